@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripStatusLabel9 As ToolStripStatusLabel
+    Friend WithEvents Label24 As Label
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents ListView2 As ListView
+    Friend WithEvents ColumnHeader4 As ColumnHeader
+    Friend WithEvents ColumnHeader5 As ColumnHeader
+    Friend WithEvents ColumnHeader6 As ColumnHeader
+    Friend WithEvents ColumnHeader8 As ColumnHeader
+    Friend WithEvents ColumnHeader9 As ColumnHeader
+    Friend WithEvents Label167 As Label
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel13 As ToolStripStatusLabel
+    Private WithEvents ButtonItem8 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents mainmenu As DevComponents.DotNetBar.Bar
+    Private WithEvents ButtonItem01 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0102 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0101 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0104 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem02 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0201 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0103 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0105 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0106 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0107 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem03 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0301 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem04 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0401 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0202 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0203 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0204 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0302 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0303 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0304 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0305 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0306 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0307 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem06 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0601 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0402 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0403 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0404 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0405 As DevComponents.DotNetBar.ButtonItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents ButtonItem0904 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0905 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1202 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1203 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1204 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem14 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1401 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem13 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1301 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1302 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1303 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem15 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1501 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1502 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1503 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1504 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1505 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1506 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1507 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem16 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents CheckBoxItem1 As DevComponents.DotNetBar.CheckBoxItem
+    Private WithEvents CheckBoxItem2 As DevComponents.DotNetBar.CheckBoxItem
+    Private WithEvents ButtonItem140101 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140102 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140103 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140104 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140105 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140106 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140107 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140110 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140111 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140112 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140113 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem17 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1701 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1702 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0906 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0907 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0908 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0909 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem4001 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem4002 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem4003 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem5 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem19 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem20 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Private WithEvents ButtonItem21 As DevComponents.DotNetBar.ButtonItem
+End Class

@@ -1,0 +1,62 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox13 As TextBox
+    Friend WithEvents TextBox8 As TextBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label25 As Label
+
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label73 As Label
+    Private WithEvents ButtonItem52 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ListView3 As ListView
+    Friend WithEvents ColumnHeader7 As ColumnHeader
+    Friend WithEvents ColumnHeader10 As ColumnHeader
+    Friend WithEvents ColumnHeader11 As ColumnHeader
+    Friend WithEvents Button13 As Button
+    Friend WithEvents Button26 As Button
+    Friend WithEvents Button27 As Button
+    Friend WithEvents TextBox19 As TextBox
+    Friend WithEvents DateTimePicker3 As DateTimePicker
+    Private WithEvents ButtonItem53 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem55 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem56 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem54 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Panel12 As Panel
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label74 As Label
+    Private WithEvents ButtonItem57 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem58 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem59 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem60 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem61 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem62 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem63 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem64 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Button28 As Button
+    Private WithEvents ButtonItem67 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Label102 As Label
+    Private WithEvents ButtonItem66 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem68 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem70 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem73 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem79 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ToolStripLabel5 As ToolStripLabel
+    Friend WithEvents ToolStripLabel4 As ToolStripLabel
+    Friend WithEvents ToolStripLabel6 As ToolStripLabel
+    Friend WithEvents Process4 As Process
+    Friend WithEvents GroupBox11 As GroupBox
+    Private WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label171 As Label
+    Friend WithEvents Label169 As Label
+End Class

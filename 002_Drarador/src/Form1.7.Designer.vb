@@ -1,0 +1,61 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Process5 As System.Diagnostics.Process
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Private WithEvents ButtonItem72 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Private WithEvents ButtonItem74 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem75 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem76 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem77 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem1402 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem69 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140201 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem6 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem7 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem9 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140203 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem71 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem140205 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem18 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem80 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem84 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem86 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Label221 As System.Windows.Forms.Label
+    Friend WithEvents Label220 As System.Windows.Forms.Label
+    Friend WithEvents Label219 As System.Windows.Forms.Label
+    Friend WithEvents Label211 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripStatusLabel12 As System.Windows.Forms.ToolStripStatusLabel
+    Private WithEvents ButtonItem83 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem85 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem0205 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Process6 As System.Diagnostics.Process
+    Private WithEvents ButtonItem78 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem94 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem95 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem96 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Private WithEvents ButtonItem97 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Process7 As System.Diagnostics.Process
+    Friend WithEvents Button31 As System.Windows.Forms.Button
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox8 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+
+End Class

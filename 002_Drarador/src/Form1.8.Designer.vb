@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label103 As Label
+    Friend WithEvents TextBox16 As TextBox
+    Friend WithEvents TextBox14 As TextBox
+    Friend WithEvents Label80 As Label
+    Private WithEvents ButtonItem99 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label110 As Label
+    Private WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Process8 As Process
+    Friend WithEvents Process9 As Process
+    Private WithEvents GroupPanel2 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents Label22 As Label
+    Private WithEvents ButtonItem100 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem102 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem101 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ToolStripButton5 As ToolStripButton
+    Private WithEvents ButtonItem81 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem103 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem105 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem104 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem106 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem107 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem24 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem43 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem65 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem98 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem111 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem108 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ToolStripStatusLabel16 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel17 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel14 As ToolStripStatusLabel
+    Private WithEvents ButtonItem26 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ToolStripStatusLabel15 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel18 As ToolStripStatusLabel
+    Friend WithEvents Timer2 As Timer
+    Private WithEvents ButtonItem109 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TextBox20 As TextBox
+    Private WithEvents ButtonItem110 As DevComponents.DotNetBar.ButtonItem
+    Private WithEvents ButtonItem112 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Panel14 As Panel
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents Label116 As Label
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents TextBox9 As TextBox
+    Friend WithEvents TextBox10 As TextBox
+    Friend WithEvents Label78 As Label
+    Friend WithEvents Label79 As Label
+    Friend WithEvents GroupBox14 As GroupBox
+End Class

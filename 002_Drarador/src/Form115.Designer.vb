@@ -1,0 +1,57 @@
+Partial Class Form115
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public Event RecordSelected As RecordSelectedEventHandler
+    Friend WithEvents DateTimePicker1 As DateTimePicker
+    Friend WithEvents Label216 As Label
+    Friend WithEvents Label217 As Label
+    Friend WithEvents Label55 As Label
+    Friend WithEvents ComboBox19 As ComboBox
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents TextBox17 As TextBox
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents ToolStripButton1 As ToolStripButton
+    Friend WithEvents ToolStripButton2 As ToolStripButton
+    Friend WithEvents ToolStripButton3 As ToolStripButton
+    Friend WithEvents ToolStrip2 As ToolStrip
+    Friend WithEvents ToolStripLabel1 As ToolStripLabel
+    Friend WithEvents ToolStripButton6 As ToolStripButton
+    Friend WithEvents ToolStripButton7 As ToolStripButton
+    Friend WithEvents ToolStripTextBox1 As ToolStripTextBox
+    Friend WithEvents ToolStripButton8 As ToolStripButton
+    Friend WithEvents ToolStripButton9 As ToolStripButton
+    Friend WithEvents ToolStripLabel2 As ToolStripLabel
+    Friend WithEvents ToolStripLabel5 As ToolStripLabel
+    Friend WithEvents ToolStripLabel3 As ToolStripLabel
+    Friend WithEvents ToolStripLabel4 As ToolStripLabel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents ComboBox3 As ComboBox
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents ToolStripButton12 As ToolStripButton
+    Friend WithEvents RadioButton1 As RadioButton
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label175 As Label
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents ComboBox5 As ComboBox
+    Friend WithEvents TextBox10 As TextBox
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents Button3 As Button
+    Friend WithEvents ListBox3 As ListBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form12
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button3 As Button
+    Friend WithEvents ListBox7 As ListBox
+    Friend WithEvents ListBox8 As ListBox
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents GroupBox9 As GroupBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Button19 As Button
+    Friend WithEvents Label76 As Label
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Label73 As Label
+    Friend WithEvents ListBox9 As ListBox
+    Friend WithEvents DomainUpDown1 As DomainUpDown
+    Friend WithEvents Label207 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents Label79 As Label
+    Friend WithEvents ListBox10 As ListBox
+    Friend WithEvents ComboBox4 As ComboBox
+    Friend WithEvents Label74 As Label
+    Friend WithEvents GroupBox11 As GroupBox
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Label82 As Label
+    Friend WithEvents GroupBox12 As GroupBox
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents Button20 As Button
+    Friend WithEvents Button21 As Button
+    Friend WithEvents GroupBox13 As GroupBox
+    Friend WithEvents ListBox11 As ListBox
+    Friend WithEvents DateTimePicker2 As DateTimePicker
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents ComboBox5 As ComboBox
+    Friend WithEvents Label91 As Label
+    Friend WithEvents TextBox13 As TextBox
+    Friend WithEvents Label92 As Label
+    Friend WithEvents TextBox14 As TextBox
+End Class

@@ -1,0 +1,461 @@
+Imports System.Data.SqlClient
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+Partial Public Class Form123
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Saves changes to the employee currently loaded in selected_mat, renames the agent in linked
+    ''' tables when the name changed, then rebuilds the tree and reselects the record.
+    ''' </summary>
+    Sub up_m()
+        Try
+
+
+            ' Builds the composite key from name and id, for example "Ali" and "M7" give "Ali
+            ' -M7"; it is compared with selected_mat and is also the tree node text to select
+            ' again after the reload.
+            namedd = TextBox18.Text.Trim & " -" & TextBox19.Text.Trim
+            nodeup = namedd
+            query3 = "select * from employee where ecom = @ecom"
+            data_adapter3 = New SqlDataAdapter(query3, CSUD)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@ecom", selected_mat)
+            data_set3 = New DataSet
+            data_adapter3.Fill(data_set3)
+            ' If several rows match, the last one's serial is used; with none, se keeps whatever
+            ' value it held before.
+            kk3 = data_set3.Tables(0).Rows.Count - 1
+            If kk3 >= 0 Then
+                data_row3 = data_set3.Tables(0).Rows(kk3)
+                se = data_row3.Item("serial")
+            End If
+            ' The duplicate check is skipped when the composite key is unchanged. Otherwise the
+            ' record's own serial is passed so it can be told apart from other records.
+            If namedd = selected_mat Then
+            Else
+                chk_name(TextBox19.Text.Trim, TextBox18.Text.Trim, se)
+                ' useid 1 flags the id box and 2 the name box; it is reset to 0 before leaving so
+                ' the next attempt starts clean.
+                If useid = 1 Then
+                    useid = 0
+                    TextBox19.Select()
+                    TextBox19.Focus()
+                    TextBox19.SelectAll()
+                    Label88.BackColor = Color.Red
+                    Exit Sub
+
+                End If
+                If useid = 2 Then
+                    useid = 0
+                    TextBox18.Select()
+                    TextBox18.Focus()
+                    TextBox18.SelectAll()
+                    Label87.BackColor = Color.Red
+                    Exit Sub
+
+                End If
+
+
+
+                ProgressBar1.Value = 10
+            End If
+            sfraction(ComboBox6.Text.Trim, TextBox19.Text.Trim)
+            update_record("employee", se, TextBox19.Text.Trim, TextBox18.Text.Trim, ComboBox6.Text.Trim, namedd, des, level1, 0, TextBox15.Text.Trim, TextBox16.Text.Trim, TextBox17.Text, d_date2, TextBox19.Text.Trim, TextBox18.Text.Trim, ComboBox3.Text, ComboBox5.Text, TextBox5.Text.Trim, TextBox9.Text.Trim, Label31.Text, "", ComboBox4.Text.Trim, TextBox20.Text.Trim, d_date3, ComboBox2.Text.Trim, chh, Val(TextBox49.Text.Trim), rr1, TextBox6.Text.Trim, ComboBox1.Text.Trim, TextBox12.Text.Trim, TextBox10.Text.Trim, TextBox14.Text.Trim, TextBox67.Text.Trim, TextBox68.Text.Trim, TextBox13.Text.Trim, TextBox24.Text.Trim, TextBox23.Text.Trim, d_date4, TextBox29.Text.Trim, TextBox27.Text.Trim, d_date5, TextBox26.Text.Trim, d_date6, TextBox25.Text.Trim, d_date7, TextBox28.Text.Trim, TextBox32.Text.Trim, TextBox31.Text.Trim, d_date8, d_date9, TextBox30.Text.Trim, TextBox33.Text.Trim, TextBox37.Text.Trim, TextBox36.Text.Trim, d_date11, d_date10, ComboBox7.Text.Trim, TextBox34.Text.Trim, TextBox38.Text.Trim, TextBox41.Text.Trim, TextBox40.Text.Trim, d_date12, TextBox47.Text.Trim, TextBox4.Text.Trim, TextBox7.Text.Trim, Val(TextBox8.Text.Trim), ComboBox9.Text, d_date13, Val(Label106.Text.Trim), Val(TextBox35.Text.Trim), Val(TextBox48.Text.Trim), Val(TextBox50.Text.Trim), Val(TextBox51.Text.Trim), Val(TextBox52.Text.Trim), Val(TextBox53.Text.Trim), Val(Label113.Text.Trim), Val(TextBox54.Text.Trim), Val(TextBox55.Text.Trim), Val(TextBox57.Text.Trim), Val(TextBox56.Text.Trim), Val(TextBox58.Text.Trim), Val(Label115.Text.Trim), Val(Label125.Text.Trim), TextBox59.Text.Trim, ComboBox8.Text.Trim, TextBox60.Text.Trim, stst01, Label131.Text, Label133.Text, Label136.Text, Label140.Text, TextBox11.Text.Trim, d_date14, TextBox22.Text.Trim, TextBox65.Text.Trim, TextBox30.Text.Trim, ComboBox11.Text.Trim, Label132.Text, TextBox61.Text.Trim, TextBox62.Text.Trim, TextBox63.Text.Trim, TextBox66.Text.Trim, TextBox64.Text.Trim, chhh1, chhh4, chhh5, chhh6, chhh7, ComboBox12.Text, chhh8, TextBox69.Text.Trim, TextBox70.Text.Trim, rr2, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            ' Runs only for an existing agent name that actually changed; new_mat clears
+            ' old_sales, so a blank form never reaches the renames below.
+            If old_sales <> TextBox18.Text.Trim And old_sales <> "" Then
+                ' Each of the three tables is read first and then updated row by row by serial, so
+                ' every row is a separate statement and connection cycle with no shared
+                ' transaction.
+                strSQL8 = "select * from treetable where trea14 = @old"
+                data_adapter8 = New SqlDataAdapter(strSQL8, CSUD)
+                data_adapter8.SelectCommand.Parameters.AddWithValue("@old", old_sales)
+                data_set8 = New DataSet
+                data_adapter8.Fill(data_set8)
+                kk8 = data_set8.Tables(0).Rows.Count - 1
+                ' With no matching rows kk8 is -1 and the loop body never runs.
+                For i8 = 0 To kk8
+                    data_row8 = data_set8.Tables(0).Rows(i8)
+                    ser13 = data_row8.Item("serial")
+                    update_record16("treetable", "trea14", TextBox18.Text.Trim, "serial", ser13)
+
+                Next
+                strSQL8 = "select * from bill2 where agent = @old"
+                data_adapter8 = New SqlDataAdapter(strSQL8, CSUD)
+                data_adapter8.SelectCommand.Parameters.AddWithValue("@old", old_sales)
+                data_set8 = New DataSet
+                data_adapter8.Fill(data_set8)
+                kk8 = data_set8.Tables(0).Rows.Count - 1
+                For i8 = 0 To kk8
+                    data_row8 = data_set8.Tables(0).Rows(i8)
+                    ser13 = data_row8.Item("serial")
+                    update_record16("bill2", "agent", TextBox18.Text.Trim, "serial", ser13)
+
+                Next
+                strSQL8 = "select * from drarador36 where taa09 = @old"
+                data_adapter8 = New SqlDataAdapter(strSQL8, CSUD)
+                data_adapter8.SelectCommand.Parameters.AddWithValue("@old", old_sales)
+                data_set8 = New DataSet
+                data_adapter8.Fill(data_set8)
+                kk8 = data_set8.Tables(0).Rows.Count - 1
+                For i8 = 0 To kk8
+                    data_row8 = data_set8.Tables(0).Rows(i8)
+                    ser13 = data_row8.Item("serial")
+                    update_record16("drarador36", "taa09", TextBox18.Text.Trim, "serial", ser13)
+
+                Next
+            End If
+            ProgressBar1.Value = 50
+            ' The tree is rebuilt here, so the node has to be searched only after this call;
+            ' selecting earlier would point at replaced nodes.
+            lode_tree()
+            ProgressBar1.Value = 75
+            ' In this method nodeup always contains " -", so this test always passes here.
+            If nodeup <> "" Then
+
+                select_node(nodeup)
+                TreeView1.Select()
+            End If
+            ProgressBar1.Value = 100
+            ' 64 adds the information icon and 524288 turns on right-to-left reading.
+            MsgBox("تمت عملية التعديل بنجاح", 64 + 524288, "تنبيه")
+            ProgressBar1.Value = 0
+
+        Catch ex As Exception
+            MsgBox(ex.Message, 48, "DorroRio - A1656")
+        End Try
+    End Sub
+    Public Sub update_record16(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String)
+        ' Table and column names cannot be SQL parameters, so table_name, t1 and t3 are joined
+        ' into the command text as given; only fixed names from code belong there, while the
+        ' values travel as @t2 and @t4.
+        Dim sqLstr As String = "update " & table_name & " set " & t1 & " = @t2 where " & t3 & " = @t4"
+        Dim cmd As SqlCommand = New SqlCommand(sqLstr, oCmd.Connection)
+        cmd.Parameters.AddWithValue("@t2", t2)
+        cmd.Parameters.AddWithValue("@t4", t4)
+        Try
+            ' The connection is shared through oCmd, so it must be closed on entry; ADO.NET throws
+            ' when Open is called on an open connection. Finally closes it again even after an
+            ' error.
+            oCmd.Connection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            ' Errors are shown here and not rethrown, so a caller looping over rows keeps going
+            ' and rows already updated stay changed.
+            MsgBox(ex.Message, 48, "DorroRio - A4039")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Depth-first search for a node by text; NFI is the shared stop flag and is reset before the
+    ''' walk.
+    ''' </summary>
+    Sub select_node(ByVal nnode As String)
+        NFI = 0
+        For Each objnode As TreeNode In TreeView1.Nodes
+            select_node1(objnode, nnode)
+            If NFI = 1 Then Exit For
+
+        Next
+    End Sub
+    Sub select_node1(ByVal n As TreeNode, ByVal t1 As String)
+        ' NFI is written on every visit, so only the most recently visited node decides whether
+        ' the loops stop.
+        If n.Text = t1 Then
+            TreeView1.SelectedNode = n
+            TreeView1.SelectedNode.Expand()
+            NFI = 1
+        Else
+            NFI = 0
+        End If
+        For Each objnode As TreeNode In n.Nodes
+            select_node1(objnode, t1)
+            If NFI = 1 Then Exit For
+        Next
+    End Sub
+    Sub sav_m()
+        Try
+
+
+            ' Composed before the id is regenerated below, so namedd keeps the id as typed and not
+            ' the one new_id returns.
+            namedd = TextBox18.Text.Trim & " -" & TextBox19.Text.Trim
+
+            ' Empty so nothing is reselected after a new record is saved.
+            nodeup = ""
+            ' Serial 0 is passed because the new record has none yet.
+            chk_name(TextBox19.Text.Trim, TextBox18.Text.Trim, 0)
+            If useid = 1 Then
+                useid = 0
+                TextBox19.Select()
+                TextBox19.Focus()
+                TextBox19.SelectAll()
+                Label88.BackColor = Color.Red
+                Exit Sub
+
+            End If
+            ' In this method the name box is flagged by useid 3, not 2 as in up_m.
+            If useid = 3 Then
+                useid = 0
+                TextBox18.Select()
+                TextBox18.Focus()
+                TextBox18.SelectAll()
+                Label87.BackColor = Color.Red
+                Exit Sub
+
+            End If
+            ' Each call receives the previous result as its input, so removing one of the three
+            ' calls changes the id that is saved.
+            TextBox19.Text = new_id(new_neme, TextBox19.Text.Trim, "M")
+            TextBox19.Text = new_id(new_neme, TextBox19.Text.Trim, "M")
+            TextBox19.Text = new_id(new_neme, TextBox19.Text.Trim, "M")
+            ProgressBar1.Value = 10
+            sfraction(ComboBox6.Text.Trim, TextBox19.Text.Trim)
+            ProgressBar1.Value = 30
+
+            ProgressBar1.Value = 50
+            insert_record("employee", TextBox19.Text.Trim, TextBox18.Text.Trim, ComboBox6.Text.Trim, namedd, des, level1, 0, TextBox15.Text.Trim, TextBox16.Text.Trim, TextBox17.Text, d_date2, TextBox19.Text.Trim, TextBox18.Text.Trim, ComboBox3.Text, ComboBox5.Text, TextBox5.Text.Trim, TextBox9.Text.Trim, Label31.Text, "", ComboBox4.Text.Trim, TextBox20.Text.Trim, d_date3, ComboBox2.Text.Trim, chh, Val(TextBox49.Text.Trim), rr1, TextBox6.Text.Trim, ComboBox1.Text.Trim, TextBox12.Text.Trim, TextBox10.Text.Trim, TextBox14.Text.Trim, TextBox67.Text.Trim, TextBox68.Text.Trim, TextBox13.Text.Trim, TextBox24.Text.Trim, TextBox23.Text.Trim, d_date4, TextBox29.Text.Trim, TextBox27.Text.Trim, d_date5, TextBox26.Text.Trim, d_date6, TextBox25.Text.Trim, d_date7, TextBox28.Text.Trim, TextBox32.Text.Trim, TextBox31.Text.Trim, d_date8, d_date9, TextBox30.Text.Trim, TextBox33.Text.Trim, TextBox37.Text.Trim, TextBox36.Text.Trim, d_date11, d_date10, ComboBox7.Text.Trim, TextBox34.Text.Trim, TextBox38.Text.Trim, TextBox41.Text.Trim, TextBox40.Text.Trim, d_date12, TextBox47.Text.Trim, TextBox4.Text.Trim, TextBox7.Text.Trim, Val(TextBox8.Text.Trim), ComboBox9.Text, d_date13, Val(Label106.Text.Trim), Val(TextBox35.Text.Trim), Val(TextBox48.Text.Trim), Val(TextBox50.Text.Trim), Val(TextBox51.Text.Trim), Val(TextBox52.Text.Trim), Val(TextBox53.Text.Trim), Val(Label113.Text.Trim), Val(TextBox54.Text.Trim), Val(TextBox55.Text.Trim), Val(TextBox57.Text.Trim), Val(TextBox56.Text.Trim), Val(TextBox58.Text.Trim), Val(Label115.Text.Trim), Val(Label125.Text.Trim), TextBox59.Text.Trim, ComboBox8.Text.Trim, TextBox60.Text.Trim, stst01, Label131.Text, Label133.Text, Label136.Text, Label140.Text, TextBox11.Text.Trim, d_date14, TextBox22.Text.Trim, TextBox65.Text.Trim, TextBox30.Text.Trim, ComboBox11.Text.Trim, Label132.Text, TextBox61.Text.Trim, TextBox62.Text.Trim, TextBox63.Text.Trim, TextBox66.Text.Trim, TextBox64.Text.Trim, chhh1, chhh4, chhh5, chhh6, chhh7, ComboBox12.Text, chhh8, TextBox69.Text.Trim, TextBox70.Text.Trim, rr2, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            ProgressBar1.Value = 90
+            ' Clearing the form has its own handler, so a failure here only refocuses the id box;
+            ' the record is already inserted and the tree still reloads.
+            Try
+                selected_mat = ""
+                RadioButton1.Checked = True
+                RadioButton9.Checked = True
+                TextBox1.Text = ""
+                TextBox2.Text = ""
+                TextBox16.Text = ""
+                TextBox15.Text = ""
+                TextBox16.Text = ""
+                TextBox17.Text = ""
+
+                DateTimePicker2.Value = Now
+                DateTimePicker15.Value = Now
+                DateTimePicker14.Value = Now
+
+                TextBox18.Text = ""
+                ComboBox3.Text = ""
+                ComboBox5.Text = ""
+                TextBox5.Text = ""
+                TextBox9.Text = ""
+                Label31.Text = ""
+                ComboBox4.Text = ""
+                TextBox20.Text = ""
+                DateTimePicker3.Value = Now
+                ComboBox2.Text = ""
+                chh = 1
+                TextBox49.Text = "0"
+                rr1 = 1
+                TextBox6.Text = ""
+                TextBox11.Text = ""
+                TextBox22.Text = ""
+                TextBox25.Text = ""
+                TextBox30.Text = ""
+                TextBox61.Text = ""
+                TextBox62.Text = ""
+                TextBox63.Text = ""
+                TextBox66.Text = ""
+                TextBox64.Text = ""
+                CheckBox1.Checked = False
+                chhh1 = 0
+                CheckBox4.Checked = False
+                chhh4 = 0
+
+                CheckBox5.Checked = False
+                chhh5 = 0
+                CheckBox6.Checked = False
+                chhh6 = 0
+                CheckBox7.Checked = False
+                chhh7 = 0
+                ComboBox1.Text = ""
+                TextBox12.Text = ""
+                TextBox10.Text = ""
+                TextBox14.Text = ""
+                TextBox67.Text = ""
+                TextBox68.Text = ""
+                TextBox13.Text = ""
+                TextBox24.Text = ""
+                TextBox23.Text = ""
+                DateTimePicker4.Value = Now
+                TextBox29.Text = ""
+                TextBox27.Text = ""
+                DateTimePicker5.Value = Now
+                TextBox26.Text = ""
+                DateTimePicker6.Value = Now
+                TextBox25.Text = ""
+                DateTimePicker7.Value = Now
+                TextBox28.Text = ""
+
+                TextBox32.Text = ""
+                TextBox31.Text = ""
+                DateTimePicker8.Value = Now
+                DateTimePicker9.Value = Now
+                TextBox30.Text = ""
+
+                TextBox33.Text = ""
+                TextBox37.Text = ""
+                TextBox36.Text = ""
+                DateTimePicker10.Value = Now
+                DateTimePicker11.Value = Now
+                ComboBox7.Text = ""
+                TextBox34.Text = ""
+                TextBox38.Text = ""
+                TextBox41.Text = ""
+                TextBox40.Text = ""
+                DateTimePicker12.Value = Now
+                TextBox47.Text = ""
+                TextBox4.Text = ""
+                ' The next id is built from ComboBox6, which this block leaves as is, so a further
+                ' entry keeps the same selection.
+                TextBox19.Text = new_id(ComboBox6.Text.Trim, TextBox19.Text.Trim, "M")
+                TabControl1.SelectTab(TabPage3)
+            Catch ex As Exception
+
+                TextBox19.Select()
+                TextBox19.Focus()
+                TextBox19.SelectAll()
+            End Try
+            ProgressBar1.Value = 20
+
+            lode_tree()
+
+        Catch ex As Exception
+            MsgBox(ex.Message, 48, "DorroRio - A1666")
+        End Try
+    End Sub
+    Sub new_mat()
+        ' Clearing selected_mat and old_sales puts the form in new-record state, so a following
+        ' save inserts instead of renaming linked rows.
+        selected_mat = ""
+        RadioButton1.Checked = True
+        RadioButton9.Checked = True
+        TextBox1.Text = ""
+        TextBox2.Text = ""
+        TextBox16.Text = ""
+        TextBox15.Text = ""
+        TextBox16.Text = ""
+        TextBox17.Text = ""
+
+        DateTimePicker2.Value = Now
+        DateTimePicker15.Value = Now
+        DateTimePicker14.Value = Now
+
+        TextBox19.Text = ""
+        TextBox18.Text = ""
+        old_sales = ""
+        ComboBox11.Text = ""
+        ComboBox3.Text = ""
+        ComboBox5.Text = ""
+        TextBox5.Text = ""
+        TextBox9.Text = ""
+        Label31.Text = ""
+        ComboBox6.Text = ""
+
+        ComboBox4.Text = ""
+        TextBox20.Text = ""
+        DateTimePicker3.Value = Now
+        ComboBox2.Text = ""
+        chh = 1
+        TextBox49.Text = "0"
+        rr1 = 1
+        TextBox6.Text = ""
+        TextBox11.Text = ""
+        TextBox22.Text = ""
+        TextBox25.Text = ""
+        TextBox30.Text = ""
+        TextBox61.Text = ""
+        TextBox62.Text = ""
+        TextBox63.Text = ""
+        TextBox66.Text = ""
+        TextBox64.Text = ""
+        ComboBox1.Text = ""
+        TextBox12.Text = ""
+        TextBox10.Text = ""
+        TextBox14.Text = ""
+        TextBox67.Text = ""
+        TextBox68.Text = ""
+        TextBox13.Text = ""
+        TextBox24.Text = ""
+        TextBox23.Text = ""
+        DateTimePicker4.Value = Now
+        TextBox29.Text = ""
+        TextBox27.Text = ""
+        DateTimePicker5.Value = Now
+        TextBox26.Text = ""
+        DateTimePicker6.Value = Now
+        TextBox25.Text = ""
+        DateTimePicker7.Value = Now
+        TextBox28.Text = ""
+
+        TextBox32.Text = ""
+        TextBox31.Text = ""
+        DateTimePicker8.Value = Now
+        DateTimePicker9.Value = Now
+        TextBox30.Text = ""
+
+        TextBox33.Text = ""
+        TextBox37.Text = ""
+        TextBox36.Text = ""
+        DateTimePicker10.Value = Now
+        DateTimePicker11.Value = Now
+        ComboBox7.Text = ""
+        TextBox34.Text = ""
+        TextBox38.Text = ""
+        TextBox41.Text = ""
+        TextBox40.Text = ""
+        DateTimePicker12.Value = Now
+        TextBox47.Text = ""
+        TextBox4.Text = ""
+
+        TextBox1.Text = ""
+        TextBox2.Text = ""
+        TextBox3.Text = ""
+        ListBox1.Visible = False
+        ListBox2.Visible = False
+        ListBox22.Visible = False
+        CheckBox1.Checked = False
+        chhh1 = 0
+        CheckBox4.Checked = False
+        chhh4 = 0
+
+        CheckBox5.Checked = False
+        chhh5 = 0
+        CheckBox6.Checked = False
+        chhh6 = 0
+        CheckBox7.Checked = False
+        chhh7 = 0
+        RadioButton3.Checked = True
+        TextBox7.Text = ""
+        TextBox59.Text = "1"
+        DateTimePicker13.Value = Now
+        ComboBox9.Text = "شهري"
+        TextBox14.Text = "0"
+        TextBox8.Text = "0"
+        TextBox35.Text = "0"
+        TextBox48.Text = "0"
+        TextBox50.Text = "0"
+        TextBox51.Text = "0"
+        TextBox52.Text = "0"
+        TextBox53.Text = "0"
+        TextBox54.Text = "0"
+        TextBox55.Text = "0"
+        TextBox57.Text = "0"
+        TextBox56.Text = "0"
+        TextBox58.Text = "0"
+        ' The numeric 0 is converted implicitly to the text "0".
+        Label106.Text = 0
+        Label113.Text = 0
+        Label115.Text = 0
+        Label125.Text = 0
+        TextBox60.Text = ""
+        ComboBox8.Text = ""
+        ' Throws if ComboBox10 has no items.
+        ComboBox10.Text = ComboBox10.Items(0)
+        Label149.Text = "N"
+        ' TextBox8 ends up empty after being set to "0" above; Val turns the empty text into 0
+        ' when the record is saved.
+        TextBox8.Text = ""
+        DateTimePicker13.Value = Now
+    End Sub
+End Class

@@ -1,0 +1,50 @@
+Partial Class Form20
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents ListBox3 As ListBox
+    Friend WithEvents ListBox4 As ListBox
+    Friend WithEvents ListBox5 As ListBox
+    Friend WithEvents ListBox6 As ListBox
+    Friend WithEvents ListBox7 As ListBox
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents GroupBox9 As GroupBox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button10 As Button
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Button13 As Button
+    Friend WithEvents Button14 As Button
+    Friend WithEvents Button15 As Button
+    Friend WithEvents Button16 As Button
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Button19 As Button
+    Friend WithEvents Label76 As Label
+    Friend WithEvents MainMenu1 As MainMenu
+    Friend WithEvents MenuItem1 As MenuItem
+    Friend WithEvents MenuItem4 As MenuItem
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Code half of the designer partial; InitializeComponent builds all controls and layout.
+''' </summary>
+Public Class Form258
+
+End Class

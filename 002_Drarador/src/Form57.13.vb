@@ -1,0 +1,175 @@
+Imports System.Data.SqlClient
+Partial Public Class Form57
+    Inherits System.Windows.Forms.Form
+
+    Dim i_erorr1, i_erorr2 As String
+
+
+    ''' <summary>
+    ''' Copies every bill2 row whose bill31 is '1' or '2', read in bnumber order from the CSSD
+    ''' connection, by passing each row to insert_record171. Existing copies can be cleared first,
+    ''' and the progress bar follows the loop.
+    ''' </summary>
+    Sub invoic_pay2()
+
+        Try
+
+            If RadioButton18.Checked Then
+
+                If RadioButton18.Checked = True Then
+                    strSQL18 = "select * from bill2 where bill31='1' or bill31='2' order by bnumber"
+
+                ElseIf RadioButton19.Checked = True Then
+                    strSQL18 = "select * from bill2 where bill31='1' and bdate >= @strtdate and bdate <= @enddate or bill31='2' and bdate >= @strtdate and bdate <= @enddate order by bnumber"
+                End If
+            Else
+
+                If RadioButton18.Checked = True Then
+                    strSQL18 = "select * from bill2 where bill40 >= @bill40 and bill31='1' or bill31='2' order by bnumber"
+                ElseIf RadioButton19.Checked = True Then
+                    strSQL18 = "select * from bill2 where bill40 >= @bill40 and bill31='1' and bdate >= @strtdate and bdate <= @enddate or bill31='2' and bdate >= @strtdate and bdate <= @enddate order by bnumber"
+
+                End If
+
+
+            End If
+
+            data_adapter18 = New SqlDataAdapter(strSQL18, CSSD)
+            ' All three parameters are added whatever query was chosen. SQL Server accepts
+            ' parameters that the text does not use. Nothing becomes "" because a parameter whose
+            ' value is Nothing is reported as not supplied.
+            data_adapter18.SelectCommand.Parameters.AddWithValue("@strtdate", If(strtdate, ""))
+            data_adapter18.SelectCommand.Parameters.AddWithValue("@enddate", If(enddate, ""))
+            data_adapter18.SelectCommand.Parameters.AddWithValue("@bill40", If(ComboBox5.Text, ""))
+            data_set18 = New System.Data.DataSet
+            data_adapter18.Fill(data_set18)
+            ' kk18 is the index of the last row, not the row count. For example, 25 rows give kk18
+            ' = 24 and the loop runs 0 to 24. No rows give -1, which skips both the delete and the
+            ' loop.
+            kk18 = data_set18.Tables(0).Rows.Count - 1
+            ' The delete runs only when the selection returned rows, so an empty selection never
+            ' clears existing copies. It runs before any insert, so rows copied in this pass are
+            ' not removed.
+            If RadioButton23.Checked = True And kk18 >= 0 Then delet_record3("bill2", "bill31", "1", "bill31", "2")
+            If kk18 >= 0 Then
+
+                For i5 = 0 To kk18
+                    data_row18 = data_set18.Tables(0).Rows(i5)
+                    ' The row index and invoice number are stored before the insert so the Catch
+                    ' message can name the row that failed. They are String fields, so both values
+                    ' are converted to text.
+                    i_erorr1 = i5
+                    ' Val gives 0 when bnumber does not start with a number, so the message then
+                    ' shows invoice 0.
+                    i_erorr2 = Val(data_row18.Item("bnumber"))
+                    Sppr(i5, kk18)
+                    ' Sppr(i5, kk18) is called before ppr is read, both before and after the
+                    ' insert.
+                    ProgressBar1.Value = ppr
+                    ' The arguments follow a fixed column order, starting with bnumber and ending
+                    ' with bill157. Adding, removing or reordering one changes which value lands
+                    ' in which parameter position.
+                    insert_record171("bill2", data_row18.Item("bnumber"), data_row18.Item("acount"), data_row18.Item("material"), data_row18.Item("amo1"), data_row18.Item("ppu1"), data_row18.Item("sum1"), data_row18.Item("amo2"), data_row18.Item("ppu2"), data_row18.Item("sum2"), data_row18.Item("amo3"), data_row18.Item("ppu3"), data_row18.Item("sum3"), data_row18.Item("amo4"), data_row18.Item("ppu4"), data_row18.Item("sum4"), data_row18.Item("amo5"), data_row18.Item("ppu5"), data_row18.Item("sum5"), data_row18.Item("amo6"), data_row18.Item("ppu6"), data_row18.Item("sum6"), data_row18.Item("kind"), data_row18.Item("a_out"), data_row18.Item("a_in"), data_row18.Item("ppu"), data_row18.Item("s_house"), data_row18.Item("discount"), data_row18.Item("c_amount"), data_row18.Item("bdate"), data_row18.Item("payway"), data_row18.Item("bkind"), data_row18.Item("price"), data_row18.Item("mmed"), data_row18.Item("declaration"), data_row18.Item("scubnum"), data_row18.Item("fdiscount"), data_row18.Item("diskind"), data_row18.Item("msum"), data_row18.Item("profit"), data_row18.Item("transport"), data_row18.Item("place"), data_row18.Item("amo"), data_row18.Item("unite"), data_row18.Item("bname"), data_row18.Item("brank"), data_row18.Item("perprof"), data_row18.Item("gprof"), data_row18.Item("lpay"), data_row18.Item("lsel"), data_row18.Item("aco_bal"), data_row18.Item("opp_aco"), data_row18.Item("carde"), data_row18.Item("agent"), data_row18.Item("m_center"), data_row18.Item("m_discount"), data_row18.Item("m_tran"), data_row18.Item("v_end"), data_row18.Item("orderz"), data_row18.Item("bill1"), data_row18.Item("bill2"), data_row18.Item("bill3"), data_row18.Item("bill4"), data_row18.Item("bill5"), data_row18.Item("bill6"), data_row18.Item("bill7"), data_row18.Item("bill8"), data_row18.Item("bill9"), data_row18.Item("bill10"), data_row18.Item("bill11"), data_row18.Item("bill12"), data_row18.Item("bill13"), data_row18.Item("bill14"), data_row18.Item("bill15"), data_row18.Item("bill16"), data_row18.Item("bill17"), data_row18.Item("bill18"), data_row18.Item("bill19"), data_row18.Item("bill20"), data_row18.Item("bill21"), data_row18.Item("bill22"), data_row18.Item("bill23"), data_row18.Item("bill24"), data_row18.Item("bill25"), data_row18.Item("bill26"), data_row18.Item("bill27"), data_row18.Item("bill28"), data_row18.Item("bill29"), data_row18.Item("bill30"), data_row18.Item("bill31"), data_row18.Item("bill32"), data_row18.Item("bill33"), data_row18.Item("bill34"), data_row18.Item("bill35"), data_row18.Item("bill36"), data_row18.Item("bill37"), data_row18.Item("bill38"), data_row18.Item("bill39"), data_row18.Item("bill40"), data_row18.Item("bill41"), data_row18.Item("bill42"), data_row18.Item("bill43"), data_row18.Item("bill44"), data_row18.Item("bill45"), data_row18.Item("bill46"), data_row18.Item("bill47"), data_row18.Item("bill48"), data_row18.Item("bill49"), data_row18.Item("bill50"), data_row18.Item("bill51"), data_row18.Item("bill52"), data_row18.Item("bill53"), data_row18.Item("bill54"), data_row18.Item("bill55"), data_row18.Item("bill56"), data_row18.Item("bill57"), data_row18.Item("bill58"), data_row18.Item("bill59"), data_row18.Item("bill60"), data_row18.Item("bill61"), data_row18.Item("bill62"), data_row18.Item("bill63"), data_row18.Item("bill64"), data_row18.Item("bill65"), data_row18.Item("bill66"), data_row18.Item("bill67"), data_row18.Item("bill68"), data_row18.Item("bill69"), data_row18.Item("bill70"), data_row18.Item("bill71"), data_row18.Item("bill72"), data_row18.Item("bill73"), data_row18.Item("bill74"), data_row18.Item("bill75"), data_row18.Item("bill76"), data_row18.Item("bill77"), data_row18.Item("bill78"), data_row18.Item("bill79"), data_row18.Item("bill80"), data_row18.Item("bill81"), data_row18.Item("bill82"), data_row18.Item("bill83"), data_row18.Item("bill84"), data_row18.Item("bill85"), data_row18.Item("bill86"), data_row18.Item("bill87"), data_row18.Item("bill88"), data_row18.Item("bill89"), data_row18.Item("bill90"), data_row18.Item("bill91"), data_row18.Item("bill92"), data_row18.Item("bill93"), data_row18.Item("bill94"), data_row18.Item("bill95"), data_row18.Item("bill96"), data_row18.Item("bill97"), data_row18.Item("bill98"), data_row18.Item("bill99"), data_row18.Item("bill100"), data_row18.Item("bill101"), data_row18.Item("bill102"), data_row18.Item("bill103"), data_row18.Item("bill104"), data_row18.Item("bill105"), data_row18.Item("bill106"), data_row18.Item("bill107"), data_row18.Item("bill108"), data_row18.Item("bill109"), data_row18.Item("bill110"), data_row18.Item("bill111"), data_row18.Item("bill112"), data_row18.Item("bill113"), data_row18.Item("bill114"), data_row18.Item("bill115"), data_row18.Item("bill116"), data_row18.Item("bill117"), data_row18.Item("bill118"), data_row18.Item("bill119"), data_row18.Item("bill120"), data_row18.Item("bill121"), data_row18.Item("bill122"), data_row18.Item("bill123"), data_row18.Item("bill124"), data_row18.Item("bill125"), data_row18.Item("bill126"), data_row18.Item("bill127"), data_row18.Item("bill128"), data_row18.Item("bill129"), data_row18.Item("bill130"), data_row18.Item("bill131"), data_row18.Item("bill132"), data_row18.Item("bill133"), data_row18.Item("bill134"), data_row18.Item("bill135"), data_row18.Item("bill136"), data_row18.Item("bill137"), data_row18.Item("bill138"), data_row18.Item("bill139"), data_row18.Item("bill140"), data_row18.Item("bill141"), data_row18.Item("bill142"), data_row18.Item("bill143"), data_row18.Item("bill144"), data_row18.Item("bill145"), data_row18.Item("bill146"), data_row18.Item("bill147"), data_row18.Item("bill148"), data_row18.Item("bill149"), data_row18.Item("bill150"), data_row18.Item("bill151"), data_row18.Item("bill152"), data_row18.Item("bill153"), data_row18.Item("bill154"), data_row18.Item("bill155"), data_row18.Item("bill156"), data_row18.Item("bill157"))
+                    Sppr(i5, kk18)
+                    ProgressBar1.Value = ppr
+                    ' This lets the form repaint the progress bar and handle input between rows.
+                    ' Without it the window stays frozen until the loop ends.
+                    Windows.Forms.Application.DoEvents()
+                Next i5
+            End If
+            ' This reset is reached only when every row succeeded. After an exception the bar
+            ' keeps its last value.
+            ProgressBar1.Value = 0
+        Catch ex As Exception
+            ' An exception ends the whole run at that row. Rows already inserted stay in place,
+            ' and nothing after the failing row is copied.
+            MsgBox(" row " & i_erorr1 & " فاتورة رقم " & i_erorr2 & ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5124")
+        End Try
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Inserts ten values into table_name by position. No column list is given, so t1 to t10 must
+    ''' match the order of the table's columns. The table name is concatenated because SQL
+    ''' parameters cannot stand for object names.
+    ''' </summary>
+    Sub insert_record8(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String)
+
+        oCmd = New SqlCommand
+        ' oCmd only carries the connection to CSUD. The statement itself runs through oCommand.
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim m_values() As String = {t1, t2, t3, t4, t5, t6, t7, t8, t9, t10}
+        Dim m_insert As String = "insert into " & table_name & " values ( "
+        For k As Integer = 0 To m_values.Length - 1
+            ' Builds the parameter list. For ten values the result is "insert into X values (
+            ' @t1,@t2,...,@t10)".
+            m_insert &= If(k = 0, "", ",") & "@t" & (k + 1)
+        Next
+        m_insert &= ")"
+        Dim oCommand As New SqlCommand(m_insert, oCmd.Connection)
+        For k As Integer = 0 To m_values.Length - 1
+            ' Nothing becomes "", so a missing value is stored as an empty string, not NULL. Each
+            ' parameter is typed from a String value.
+            oCommand.Parameters.AddWithValue("@t" & (k + 1), If(m_values(k), ""))
+        Next
+        Try
+            oCmd.Connection.Open()
+            oCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            ' The error is shown and not rethrown, so the caller goes on as though the insert had
+            ' returned normally.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2257")
+            Exit Sub
+        Finally
+            ' This runs after Exit Sub as well, so the connection is closed on both success and
+            ' failure.
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+    Sub insert_record170(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String, ByVal t24 As String, ByVal t25 As String, ByVal t26 As String, ByVal t27 As String, ByVal t28 As String, ByVal t29 As String, ByVal t30 As String, ByVal t31 As String, ByVal t32 As String, ByVal t33 As String, ByVal t34 As String, ByVal t35 As String, ByVal t36 As String, ByVal t37 As String, ByVal t38 As String, ByVal t39 As String, ByVal t40 As String, ByVal t41 As String, ByVal t42 As String, ByVal t43 As String, ByVal t44 As String, ByVal t45 As String, ByVal t46 As String, ByVal t47 As String, ByVal t48 As String, ByVal t49 As String, ByVal t50 As String, ByVal t51 As String, ByVal t52 As String, ByVal t53 As String, ByVal t54 As String, ByVal t55 As String, ByVal t56 As String, ByVal t57 As String, ByVal t58 As String, ByVal t59 As String, ByVal t60 As String, ByVal t61 As String, ByVal t62 As String, ByVal t63 As String, ByVal t64 As String, ByVal t65 As String, ByVal t66 As String, ByVal t67 As String, ByVal t68 As String, ByVal t69 As String, ByVal t70 As String, ByVal t71 As String, ByVal t72 As String, ByVal t73 As String, ByVal t74 As String, ByVal t75 As String, ByVal t76 As String, ByVal t77 As String, ByVal t78 As String, ByVal t79 As String, ByVal t80 As String, ByVal t81 As String, ByVal t82 As String, ByVal t83 As String, ByVal t84 As String, ByVal t85 As String, ByVal t86 As String, ByVal t87 As String, ByVal t88 As String, ByVal t89 As String, ByVal t90 As String, ByVal t91 As String, ByVal t92 As String, ByVal t93 As String, ByVal t94 As String, ByVal t95 As String, ByVal t96 As String, ByVal t97 As String, ByVal t98 As String, ByVal t99 As String, ByVal t100 As String, ByVal t101 As String, ByVal t102 As String, ByVal t103 As String, ByVal t104 As String, ByVal t105 As String, ByVal t106 As String, ByVal t107 As String, ByVal t108 As String, ByVal t109 As String, ByVal t110 As String, ByVal t111 As String, ByVal t112 As String, ByVal t113 As String, ByVal t114 As String, ByVal t115 As String, ByVal t116 As String, ByVal t117 As String, ByVal t118 As String, ByVal t119 As String, ByVal t120 As String, ByVal t121 As String, ByVal t122 As String, ByVal t123 As String, ByVal t124 As String, ByVal t125 As String, ByVal t126 As String, ByVal t127 As String, ByVal t128 As String, ByVal t129 As String, ByVal t130 As String, ByVal t131 As String, ByVal t132 As String, ByVal t133 As String, ByVal t134 As String, ByVal t135 As String, ByVal t136 As String, ByVal t137 As String, ByVal t138 As String, ByVal t139 As String, ByVal t140 As String, ByVal t141 As String, ByVal t142 As String, ByVal t143 As String, ByVal t144 As String, ByVal t145 As String, ByVal t146 As String, ByVal t147 As String, ByVal t148 As String, ByVal t149 As String, ByVal t150 As String, ByVal t151 As String, ByVal t152 As String, ByVal t153 As String, ByVal t154 As String, ByVal t155 As String, ByVal t156 As String, ByVal t157 As String, ByVal t158 As String, ByVal t159 As String, ByVal t160 As String, ByVal t161 As String, ByVal t162 As String, ByVal t163 As String, ByVal t164 As String, ByVal t165 As String, ByVal t166 As String, ByVal t167 As String, ByVal t168 As String, ByVal t169 As String, ByVal t170 As String)
+
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim m_values() As String = {t1, t2, t3, t4, t5, t6, t7, t8, t9, t10,
+            t11, t12, t13, t14, t15, t16, t17, t18, t19, t20,
+            t21, t22, t23, t24, t25, t26, t27, t28, t29, t30,
+            t31, t32, t33, t34, t35, t36, t37, t38, t39, t40,
+            t41, t42, t43, t44, t45, t46, t47, t48, t49, t50,
+            t51, t52, t53, t54, t55, t56, t57, t58, t59, t60,
+            t61, t62, t63, t64, t65, t66, t67, t68, t69, t70,
+            t71, t72, t73, t74, t75, t76, t77, t78, t79, t80,
+            t81, t82, t83, t84, t85, t86, t87, t88, t89, t90,
+            t91, t92, t93, t94, t95, t96, t97, t98, t99, t100,
+            t101, t102, t103, t104, t105, t106, t107, t108, t109, t110,
+            t111, t112, t113, t114, t115, t116, t117, t118, t119, t120,
+            t121, t122, t123, t124, t125, t126, t127, t128, t129, t130,
+            t131, t132, t133, t134, t135, t136, t137, t138, t139, t140,
+            t141, t142, t143, t144, t145, t146, t147, t148, t149, t150,
+            t151, t152, t153, t154, t155, t156, t157, t158, t159, t160,
+            t161, t162, t163, t164, t165, t166, t167, t168, t169, t170}
+        ' With 170 values the text becomes "insert into X values ( @t1,...,@t170)". The parameter
+        ' names and the array positions must stay in step.
+        Dim m_insert As String = "insert into " & table_name & " values ( "
+        For k As Integer = 0 To m_values.Length - 1
+            m_insert &= If(k = 0, "", ",") & "@t" & (k + 1)
+        Next
+        m_insert &= ")"
+        Dim oCommand As New SqlCommand(m_insert, oCmd.Connection)
+        For k As Integer = 0 To m_values.Length - 1
+            ' A Nothing argument is stored as "", as in insert_record8.
+            oCommand.Parameters.AddWithValue("@t" & (k + 1), If(m_values(k), ""))
+        Next
+        Try
+            oCmd.Connection.Open()
+            oCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            ' Errors are only shown to the user. A caller looping over rows will move on to the
+            ' next row after a failed insert.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5109")
+            Exit Sub
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,628 @@
+Imports Drarador.ReportDocument
+Imports System.Data.SqlClient
+Imports Microsoft.VisualBasic.Compatibility.VB6
+Imports System.Drawing.Printing
+
+Imports System.Data.Odbc
+Imports Microsoft.VisualBasic.DateAndTime
+Imports DevComponents.DotNetBar2
+
+Imports System.Management
+
+
+Imports System.Threading.Thread
+
+Partial Public Class Form6
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Hover style is 12pt bold and underlined. The matching reset handler sets the label back to
+    ''' regular at 13pt, so keep the two in step when changing either.
+    ''' </summary>
+    Private Sub Label60_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label60.MouseMove
+        Label60.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    ''' <summary>
+    ''' Clears the hover style from both Label48 and Label60. The Button3 and Button4 focus handlers
+    ''' call this before highlighting their own label, so only one label in the pair looks active.
+    ''' </summary>
+    Private Sub Label62_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label62.MouseMove
+        Label48.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label60.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
+
+    End Sub
+
+    ''' <summary>
+    ''' Posts the voucher in the grid. When kin is 1 it writes a new voucher under new_number + 1.
+    ''' When kin is 2 it deletes the voucher stored under old_number and writes it again under the
+    ''' same number. Both Button1 and this label run this same path.
+    ''' </summary>
+    Private Sub Label63_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label63.Click
+        ' im stays Nothing. The hover handlers never read sender or e, so they accept it.
+        Dim im As MouseEventArgs
+        Dim asass As String
+        Label74_MouseMove(sender, im)
+
+        ' In a custom format, "/" is the current culture's date separator, so the stored text
+        ' depends on the machine's regional settings.
+        date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+
+        ' If the current row's account cell is blank, it is treated as the unfilled new row and
+        ' left out. With an empty grid, lin becomes -1: the row loops run zero times, but the
+        ' TextBox3 entries below are still written.
+        lin = DataGrid1.CurrentCell.RowNumber
+        If DataGrid1.Item(lin, 1).ToString = "" Then
+            lin = lin - 1
+        End If
+
+        GroupBox10.Visible = False
+
+        For i = 0 To lin
+            acount_exist(DataGrid1.Item(i, 1).ToString)
+        Next
+
+
+        ' acoex is tested only after every row has been checked, so a single flagged account stops
+        ' the whole voucher before anything is written. It is cleared here so the next attempt
+        ' starts from 0.
+        If acoex = 1 Then
+            acoex = 0
+            GroupBox11.Visible = True
+            GroupBox11.BringToFront()
+            ' The dismiss button gets focus, so the keyboard can close the warning at once.
+            Button20.Select()
+            Exit Sub
+        End If
+        get_number("bond3")
+
+        If kin = 1 Then
+            ' Incremented once, before the row loop, so every record written for this voucher
+            ' carries the same cardenal value.
+            cardenal = cardenal + 1
+
+            For i = 0 To lin
+                ' Rows whose account cell is blank post nothing, so gaps in the grid are skipped.
+                If DataGrid1.Item(i, 1).ToString.Trim <> "" Then
+                ' The account name goes through Modify_table three times, and the result names the
+                ' ledger table used by insert_record. The delete path when kin is 2 uses the same
+                ' three passes, so the names must stay identical or old rows are not removed.
+                asass = Modify_table(DataGrid1.Item(i, 1).ToString)
+                asass = Modify_table(asass)
+                asass = Modify_table(asass)
+                ' bond3 gets the number through Modify_num, while the ledger and daily records get
+                ' it as written. delet_record for bond3 also uses Modify_num(old_number), so both
+                ' sides must keep that form.
+                insert_record1("bond3", DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, Modify_num(new_number + 1), "دفع", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, cardenal, orderz, ComboBox19.Text.Trim, 0, 0, bas42, "1", DataGrid1.Item(i, 0), "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "")
+
+                insert_record(asass, DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, (new_number + 1), "دفع", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
+
+
+                    ' The daily journal is keyed by the text "دفع " followed by the voucher
+                    ' number. delet_record1 finds old entries by exactly this text, so its format
+                    ' must not change.
+                    insert_record5("daily", DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), TextBox2.Text, date1, "دفع " & (new_number + 1), " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
+                End If
+
+            Next
+
+
+            ' Balancing entry for the account in TextBox3. It is written once after all rows and
+            ' passes c where the rows pass d.
+            name2 = Modify_table(TextBox3.Text.Trim)
+            name2 = Modify_table(name2)
+            name2 = Modify_table(name2)
+
+
+            insert_record(name2, 0, c, TextBox3.Text, TextBox2.Text, date1, (new_number + 1), "دفع", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
+            ' In Visual Basic, + binds tighter than &, so this gives the same key text as the row
+            ' entries, for example "دفع 15" when new_number is 14.
+            insert_record5("daily", 0, c.ToString, TextBox3.Text, TextBox2.Text, date1, "دفع " & new_number + 1, " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
+
+            h = h + 1
+            updat = 0
+
+            Label26_Click(sender, e)
+            ' Exit Sub keeps the rewrite block below from running after a new voucher has been
+            ' posted.
+            TextBox1.Text = new_number + 1
+            Exit Sub
+        End If
+
+
+        If kin = 2 Then
+            ProgressBar1.Value = 40
+
+            ' ListBox5 holds the accounts of the voucher as previously saved. Their ledger rows
+            ' are removed before the grid is written again, so accounts dropped from the grid are
+            ' not left behind.
+            For i = 0 To (ListBox5.Items.Count - 1)
+
+                Dim vali = ListBox5.Items(i)
+
+                asass = Modify_table(vali)
+                asass = Modify_table(asass)
+                asass = Modify_table(asass)
+
+                delet_record("bond3", "bnumber", Modify_num(old_number), "دفع")
+
+                delet_record(asass, "bnumber", old_number, "دفع")
+
+            Next
+
+
+            ' old_name is the paying account as previously saved. It may differ from the current
+            ' TextBox3, so the old balancing entry is deleted under old_name.
+            name2 = Modify_table(old_name)
+            name2 = Modify_table(name2)
+            name2 = Modify_table(name2)
+
+            delet_record(name2, "bnumber", old_number, "دفع")
+            ' All daily lines of the old voucher share one key text, so a single call removes
+            ' them.
+            delet_record1("daily", "bkind", "دفع " & old_number)
+
+            ProgressBar1.Value = 60
+
+            For i = 0 To lin
+                If DataGrid1.Item(i, 1).ToString.Trim <> "" Then
+                    asass = Modify_table(DataGrid1.Item(i, 1).ToString)
+                    asass = Modify_table(asass)
+                    asass = Modify_table(asass)
+                    ' Rewritten under old_number, so the voucher keeps its number and the keys
+                    ' stay in the form delet_record expects.
+                    insert_record1("bond3", DataGrid1.Item(i, 0), 0, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, Modify_num(old_number), "دفع", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, car, orderz, ComboBox19.Text.Trim, 0, 0, bas42, "1", DataGrid1.Item(i, 0), "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "")
+
+                    insert_record(asass, DataGrid1.Item(i, 0), 0, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, old_number, "دفع", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
+
+
+                    insert_record5("daily", DataGrid1.Item(i, 0), 0, DataGrid1.Item(i, 1), TextBox2.Text, date1, "دفع " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
+
+                End If
+
+            Next
+
+
+            ProgressBar1.Value = 80
+
+            name2 = Modify_table(TextBox3.Text.Trim)
+            name2 = Modify_table(name2)
+            name2 = Modify_table(name2)
+            insert_record(name2, 0, c, TextBox3.Text, TextBox2.Text, date1, old_number, "دفع", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
+            insert_record5("daily", 0, c.ToString, TextBox3.Text, TextBox2.Text, date1, "دفع " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
+            ProgressBar1.Value = 50
+
+            ' Called only after every insert, so it sees the voucher as rewritten.
+            get_newlists(old_number)
+
+
+        End If
+
+    End Sub
+    Private Sub Label63_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label63.MouseMove
+        Label63.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+
+    ''' <summary>
+    ''' Reset for the Label63 and Label72 pair, back to regular at 13pt.
+    ''' </summary>
+    Private Sub Label74_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label74.MouseMove
+        Label63.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label72.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the entry panel without posting anything.
+    ''' </summary>
+    Private Sub Label72_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label72.Click
+        Dim im As MouseEventArgs
+
+        Label74_MouseMove(sender, im)
+
+        GroupBox10.Visible = False
+    End Sub
+
+    Private Sub Label72_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label72.MouseMove
+        Label72.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+
+    ''' <summary>
+    ''' Button1 forwards its own sender and e. Label63_Click does not read either, so the button and
+    ''' the label behave the same.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Call Label63_Click(sender, e)
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Call Label72_Click(sender, e)
+    End Sub
+
+    Private Sub Label82_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label82.Click
+
+    End Sub
+
+    ''' <summary>
+    ''' Focus pattern used by every button below: on Enter, first reset the group's labels, then
+    ''' highlight the button's own label; on Leave, reset again. Calling the reset first means that
+    ''' moving focus between buttons of one group never leaves two labels highlighted.
+    ''' </summary>
+    Private Sub Button1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Enter
+        Dim im As MouseEventArgs
+        Call Label74_MouseMove(sender, im)
+        Call Label63_MouseMove(sender, im)
+
+
+    End Sub
+
+    Private Sub Button1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Leave
+        Dim im As MouseEventArgs
+        Call Label74_MouseMove(sender, im)
+    End Sub
+
+    Private Sub Button2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Enter
+        Dim im As MouseEventArgs
+        Call Label74_MouseMove(sender, im)
+        Call Label72_MouseMove(sender, im)
+    End Sub
+
+    Private Sub Button2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Leave
+        Dim im As MouseEventArgs
+        Call Label74_MouseMove(sender, im)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Call Label60_Click(sender, e)
+
+
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Call Label48_Click(sender, e)
+    End Sub
+
+    Private Sub Button3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Enter
+        Dim im As MouseEventArgs
+        Call Label62_MouseMove(sender, im)
+        Call Label60_MouseMove(sender, im)
+
+
+    End Sub
+
+    Private Sub Button3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Leave
+        Dim im As MouseEventArgs
+        Call Label62_MouseMove(sender, im)
+    End Sub
+
+    Private Sub Button4_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Enter
+        Dim im As MouseEventArgs
+        Call Label62_MouseMove(sender, im)
+        Call Label48_MouseMove(sender, im)
+
+
+    End Sub
+
+    Private Sub Button4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Leave
+        Dim im As MouseEventArgs
+        Call Label62_MouseMove(sender, im)
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Call Label57_Click(sender, e)
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Call Label44_Click(sender, e)
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Call Label56_Click(sender, e)
+    End Sub
+
+    Private Sub Button5_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Enter
+        Dim im As MouseEventArgs
+        Call Label59_MouseMove(sender, im)
+        Call Label57_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button5_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Leave
+        Dim im As MouseEventArgs
+        Call Label59_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button6_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Enter
+        Dim im As MouseEventArgs
+        Call Label59_MouseMove(sender, im)
+        Call Label44_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button6_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Leave
+        Dim im As MouseEventArgs
+        Call Label59_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button7_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button7.Enter
+        Dim im As MouseEventArgs
+        Call Label59_MouseMove(sender, im)
+        Call Label56_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button7_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button7.Leave
+        Dim im As MouseEventArgs
+        Call Label59_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Call Label53_Click(sender, e)
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        Call Label52_Click(sender, e)
+    End Sub
+
+    Private Sub Button8_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button8.Enter
+        Dim im As MouseEventArgs
+        Call Label55_MouseMove(sender, im)
+        Call Label53_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button8_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button8.Leave
+        Dim im As MouseEventArgs
+        Call Label55_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button9_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.Enter
+        Dim im As MouseEventArgs
+        Call Label55_MouseMove(sender, im)
+        Call Label52_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button9_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.Leave
+        Dim im As MouseEventArgs
+        Call Label55_MouseMove(sender, im)
+
+    End Sub
+
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        Call Label49_Click(sender, e)
+    End Sub
+
+    Private Sub Button10_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Enter
+        Dim im As MouseEventArgs
+
+
+        Call Label49_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button10_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Leave
+        Dim im As MouseEventArgs
+
+
+        Call Label51_MouseMove(sender, im)
+
+    End Sub
+
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        Call Label45_Click(sender, e)
+    End Sub
+
+    Private Sub Button11_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Enter
+        Dim im As MouseEventArgs
+
+        Call Label45_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button11_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Leave
+        Dim im As MouseEventArgs
+
+        Call Label47_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        Call Label42_Click(sender, e)
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        Call Label43_Click(sender, e)
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Call Label41_Click(sender, e)
+    End Sub
+
+    Private Sub Button12_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button12.Enter
+        Dim im As MouseEventArgs
+        Call Label39_MouseMove(sender, im)
+        Call Label42_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button12_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button12.Leave
+        Dim im As MouseEventArgs
+        Call Label39_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button13_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button13.Enter
+        Dim im As MouseEventArgs
+        Call Label39_MouseMove(sender, im)
+        Call Label43_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button13_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button13.Leave
+        Dim im As MouseEventArgs
+        Call Label39_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button14_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Enter
+        Dim im As MouseEventArgs
+        Call Label39_MouseMove(sender, im)
+        Call Label41_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button14_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Leave
+        Dim im As MouseEventArgs
+        Call Label39_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        Call Label35_Click(sender, e)
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        Call Label36_Click(sender, e)
+    End Sub
+
+    Private Sub Button15_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.Enter
+        Dim im As MouseEventArgs
+        Call Label38_MouseMove(sender, im)
+        Call Label35_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button15_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.Leave
+        Dim im As MouseEventArgs
+        Call Label38_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button16_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.Enter
+        Dim im As MouseEventArgs
+        Call Label38_MouseMove(sender, im)
+        Call Label36_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button16_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.Leave
+        Dim im As MouseEventArgs
+        Call Label38_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+        Call Label30_Click(sender, e)
+    End Sub
+
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
+        Call Label29_Click(sender, e)
+    End Sub
+
+    Private Sub Button17_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button17.Enter
+        Dim im As MouseEventArgs
+        Call Label40_MouseMove(sender, im)
+        Call Label30_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button17_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button17.Leave
+        Dim im As MouseEventArgs
+        Call Label40_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button18_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button18.Enter
+        Dim im As MouseEventArgs
+        Call Label40_MouseMove(sender, im)
+        Call Label29_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button18_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button18.Leave
+        Dim im As MouseEventArgs
+        Call Label40_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        Call Label75_Click(sender, e)
+    End Sub
+
+    Private Sub Button19_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button19.Enter
+        Dim im As MouseEventArgs
+        Call Label75_MouseMove(sender, im)
+
+    End Sub
+
+    Private Sub Button19_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button19.Leave
+        Dim im As MouseEventArgs
+        Call Label76_MouseMove(sender, im)
+
+    End Sub
+
+    ''' <summary>
+    ''' Form34 is a new instance. It is shown before this form closes, and nothing entered here is
+    ''' passed to it.
+    ''' </summary>
+    Private Sub Label75_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label75.Click
+
+        Dim af As New Form34
+
+        af.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub Label75_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label75.MouseMove
+        Label75.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    ''' <summary>
+    ''' This reset uses 14pt, not the 13pt used by the other groups.
+    ''' </summary>
+    Private Sub Label76_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label76.MouseMove
+        Label75.Font = New Font("Arial", 14, FontStyle.Regular)
+    End Sub
+
+    ''' <summary>
+    ''' Dismisses the missing-account warning shown by Label63_Click. Nothing has been posted at
+    ''' that point, so the grid can be corrected and posted again.
+    ''' </summary>
+    Private Sub Label81_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label81.Click
+
+        GroupBox11.Visible = False
+
+    End Sub
+
+    Private Sub Label81_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label81.MouseMove
+        Label81.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label82_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label82.MouseMove
+        Label81.Font = New Font("Arial", 14, FontStyle.Regular)
+    End Sub
+
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
+        Call Label81_Click(sender, e)
+
+    End Sub
+
+    Private Sub Button20_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button20.Enter
+        Dim im As MouseEventArgs
+
+        Call Label81_MouseMove(sender, im)
+
+    End Sub
+
+End Class

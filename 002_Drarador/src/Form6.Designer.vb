@@ -1,0 +1,49 @@
+Partial Class Form6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents DataGrid1 As DataGrid
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents ListBox2 As ListBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents ListBox3 As ListBox
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents TextBox6 As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents Label43 As Label
+    Friend WithEvents TextBox10 As TextBox
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents ListBox1 As ListBox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label38 As Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox182 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox183 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage16 As System.Windows.Forms.TabPage
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox37 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox38 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox40 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox41 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox42 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox43 As System.Windows.Forms.ComboBox
+    Friend WithEvents RadioButton54 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox161 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel31 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl7 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage17 As System.Windows.Forms.TabPage
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents CheckedListBox4 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents Panel35 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton55 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton63 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton64 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox172 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox147 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox148 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox177 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox149 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox184 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox150 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox185 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox151 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox152 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox186 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox187 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox153 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox154 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox155 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox188 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox189 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox156 As System.Windows.Forms.TextBox
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents TextBox157 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox158 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox159 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox160 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox161 As TextBox
+    Friend WithEvents TextBox162 As TextBox
+    Friend WithEvents TextBox163 As TextBox
+    Friend WithEvents TextBox164 As TextBox
+    Friend WithEvents CheckBox191 As CheckBox
+    Friend WithEvents CheckBox192 As CheckBox
+    Friend WithEvents CheckBox193 As CheckBox
+    Friend WithEvents CheckBox194 As CheckBox
+    Friend WithEvents CheckBox195 As CheckBox
+    Friend WithEvents CheckBox196 As CheckBox
+    Friend WithEvents CheckBox197 As CheckBox
+    Friend WithEvents CheckBox198 As CheckBox
+    Friend WithEvents CheckBox199 As CheckBox
+    Friend WithEvents Label189 As Label
+    Friend WithEvents Label191 As Label
+    Friend WithEvents Label192 As Label
+    Friend WithEvents Panel36 As Panel
+    Friend WithEvents RadioButton65 As RadioButton
+    Friend WithEvents RadioButton66 As RadioButton
+    Friend WithEvents Panel37 As Panel
+    Friend WithEvents RadioButton67 As RadioButton
+    Friend WithEvents RadioButton68 As RadioButton
+    Friend WithEvents RadioButton69 As RadioButton
+    Friend WithEvents CheckBox202 As CheckBox
+    Friend WithEvents CheckBox203 As CheckBox
+    Friend WithEvents Label193 As Label
+    Friend WithEvents TabPage18 As TabPage
+    Friend WithEvents CheckBox204 As CheckBox
+    Friend WithEvents Panel38 As Panel
+    Friend WithEvents RadioButton70 As RadioButton
+    Friend WithEvents RadioButton71 As RadioButton
+    Friend WithEvents RadioButton72 As RadioButton
+    Friend WithEvents RadioButton73 As RadioButton
+    Friend WithEvents RadioButton74 As RadioButton
+    Friend WithEvents RadioButton75 As RadioButton
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents RadioButton76 As RadioButton
+    Friend WithEvents RadioButton77 As RadioButton
+    Friend WithEvents Label194 As Label
+    Friend WithEvents TextBox165 As TextBox
+    Friend WithEvents CheckBox205 As CheckBox
+    Friend WithEvents Label195 As Label
+    Friend WithEvents CheckBox206 As CheckBox
+    Friend WithEvents TextBox166 As TextBox
+    Friend WithEvents CheckBox207 As CheckBox
+    Friend WithEvents CheckBox208 As CheckBox
+    Friend WithEvents CheckBox209 As CheckBox
+    Friend WithEvents CheckBox210 As CheckBox
+    Friend WithEvents CheckBox211 As CheckBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox212 As CheckBox
+    Friend WithEvents TabPage19 As TabPage
+    Friend WithEvents Label198 As Label
+    Friend WithEvents ComboBox39 As ComboBox
+    Friend WithEvents Label201 As Label
+    Friend WithEvents ComboBox44 As ComboBox
+    Friend WithEvents ComboBox45 As ComboBox
+    Friend WithEvents Label203 As Label
+    Friend WithEvents TextBox169 As TextBox
+    Friend WithEvents Label205 As Label
+    Friend WithEvents ListBox21 As ListBox
+    Friend WithEvents Label211 As Label
+    Friend WithEvents ComboBox46 As ComboBox
+    Friend WithEvents Label212 As Label
+    Friend WithEvents Label214 As Label
+    Friend WithEvents Label215 As Label
+    Friend WithEvents Label216 As Label
+    Friend WithEvents TextBox171 As TextBox
+    Friend WithEvents Label217 As Label
+    Friend WithEvents Label219 As Label
+    Friend WithEvents TextBox173 As TextBox
+    Friend WithEvents ListBox44 As ListBox
+    Friend WithEvents Label220 As Label
+    Friend WithEvents Label221 As Label
+    Friend WithEvents ComboBox47 As ComboBox
+    Friend WithEvents TextBox174 As TextBox
+    Friend WithEvents ComboBox48 As ComboBox
+    Friend WithEvents Label222 As Label
+    Friend WithEvents Label223 As Label
+    Friend WithEvents ComboBox49 As ComboBox
+    Friend WithEvents TextBox175 As TextBox
+    Friend WithEvents ListBox45 As ListBox
+    Friend WithEvents Label224 As Label
+    Friend WithEvents ListBox46 As ListBox
+    Friend WithEvents ListBox47 As ListBox
+    Friend WithEvents CheckBox200 As CheckBox
+    Friend WithEvents TextBox167 As TextBox
+    Friend WithEvents RadioButton94 As RadioButton
+    Friend WithEvents RadioButton95 As RadioButton
+    Friend WithEvents RadioButton96 As RadioButton
+    Friend WithEvents TabControl8 As TabControl
+    Friend WithEvents TabPage20 As TabPage
+    Friend WithEvents Label196 As Label
+    Friend WithEvents CheckedListBox5 As CheckedListBox
+    Friend WithEvents Label199 As Label
+    Friend WithEvents Panel40 As Panel
+    Friend WithEvents RadioButton78 As RadioButton
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton79 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton80 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox220 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox184 As System.Windows.Forms.TextBox
+    Friend WithEvents Label200 As System.Windows.Forms.Label
+    Friend WithEvents TextBox188 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox192 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox223 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox226 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label213 As System.Windows.Forms.Label
+    Friend WithEvents Label226 As System.Windows.Forms.Label
+    Friend WithEvents TabPage21 As System.Windows.Forms.TabPage
+    Friend WithEvents Label228 As System.Windows.Forms.Label
+    Friend WithEvents TextBox194 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox241 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage22 As System.Windows.Forms.TabPage
+    Friend WithEvents Label218 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox36 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label245 As System.Windows.Forms.Label
+    Friend WithEvents ListBox50 As System.Windows.Forms.ListBox
+    Friend WithEvents Label250 As System.Windows.Forms.Label
+    Friend WithEvents TextBox202 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox55 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label251 As System.Windows.Forms.Label
+    Friend WithEvents Label252 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox56 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel39 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton81 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton82 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label225 As System.Windows.Forms.Label
+    Friend WithEvents Panel41 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton83 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton84 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl9 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage23 As System.Windows.Forms.TabPage
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents CheckedListBox6 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox17 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox32 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox172 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox176 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox57 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox58 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox177 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox178 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox179 As System.Windows.Forms.TextBox
+End Class

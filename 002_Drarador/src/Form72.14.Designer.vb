@@ -1,0 +1,54 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox59 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox60 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox180 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TextBox181 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox183 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox185 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox187 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox189 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox190 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox62 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox64 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox65 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox106 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox215 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox216 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton87 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton88 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox217 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox218 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox219 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox221 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents TabPage24 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel43 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton92 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton93 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton97 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton98 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents TextBox193 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox227 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox230 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage25 As System.Windows.Forms.TabPage
+    Friend WithEvents Label227 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox19 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label240 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox53 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton12 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox21 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBox13 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox14 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label51 As Label
+    Friend WithEvents ComboBox50 As ComboBox
+    Friend WithEvents Label52 As Label
+    Friend WithEvents ComboBox51 As ComboBox
+    Friend WithEvents ComboBox52 As ComboBox
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents ComboBox54 As ComboBox
+    Friend WithEvents ComboBox57 As ComboBox
+    Friend WithEvents Label229 As Label
+    Friend WithEvents Label230 As Label
+    Friend WithEvents ComboBox58 As ComboBox
+    Friend WithEvents TextBox182 As TextBox
+    Friend WithEvents Label233 As Label
+    Friend WithEvents Label234 As Label
+    Friend WithEvents ListBox8 As ListBox
+    Friend WithEvents TextBox13 As TextBox
+    Friend WithEvents Label231 As Label
+    Friend WithEvents Label232 As Label
+    Friend WithEvents ListBox5 As ListBox
+    Friend WithEvents TextBox186 As TextBox
+    Friend WithEvents CheckBox61 As CheckBox
+    Friend WithEvents TextBox195 As TextBox
+    Friend WithEvents CheckBox214 As CheckBox
+    Friend WithEvents TextBox196 As TextBox
+    Friend WithEvents CheckBox224 As CheckBox
+    Friend WithEvents TextBox191 As TextBox
+    Friend WithEvents CheckBox201 As CheckBox
+    Friend WithEvents Label236 As Label
+    Friend WithEvents Panel42 As Panel
+    Friend WithEvents RadioButton18 As RadioButton
+    Friend WithEvents RadioButton19 As RadioButton
+    Friend WithEvents Label237 As Label
+    Friend WithEvents Panel44 As Panel
+    Friend WithEvents Label238 As Label
+    Friend WithEvents Panel45 As Panel
+    Friend WithEvents TextBox197 As TextBox
+    Friend WithEvents RadioButton20 As RadioButton
+    Friend WithEvents RadioButton86 As RadioButton
+    Friend WithEvents RadioButton89 As RadioButton
+    Friend WithEvents CheckBox48 As CheckBox
+    Friend WithEvents Label239 As Label
+    Friend WithEvents ComboBox59 As ComboBox
+    Friend WithEvents CheckBox51 As CheckBox
+    Friend WithEvents TextBox198 As TextBox
+    Friend WithEvents CheckBox225 As CheckBox
+    Friend WithEvents CheckBox228 As CheckBox
+    Friend WithEvents Panel46 As Panel
+    Friend WithEvents RadioButton99 As RadioButton
+    Friend WithEvents RadioButton91 As RadioButton
+End Class

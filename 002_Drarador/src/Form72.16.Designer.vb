@@ -1,0 +1,53 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton90 As RadioButton
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Label242 As Label
+    Friend WithEvents Label243 As Label
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents CheckBox232 As CheckBox
+    Friend WithEvents CheckBox233 As CheckBox
+    Friend WithEvents Label241 As Label
+    Friend WithEvents ComboBox60 As ComboBox
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Label244 As Label
+    Friend WithEvents Label246 As Label
+    Friend WithEvents RadioButton100 As RadioButton
+    Friend WithEvents RadioButton101 As RadioButton
+    Friend WithEvents Label247 As Label
+    Friend WithEvents CheckBox234 As CheckBox
+    Friend WithEvents RadioButton102 As RadioButton
+    Friend WithEvents RadioButton103 As RadioButton
+    Friend WithEvents RadioButton104 As RadioButton
+    Friend WithEvents Panel47 As Panel
+    Friend WithEvents TabControl10 As TabControl
+    Friend WithEvents TabPage26 As TabPage
+    Friend WithEvents Label248 As Label
+    Friend WithEvents CheckedListBox7 As CheckedListBox
+    Friend WithEvents CheckBox235 As CheckBox
+    Friend WithEvents TextBox199 As TextBox
+    Friend WithEvents TextBox200 As TextBox
+    Friend WithEvents CheckBox236 As CheckBox
+    Friend WithEvents TextBox201 As TextBox
+    Friend WithEvents CheckBox237 As CheckBox
+    Friend WithEvents TextBox203 As TextBox
+    Friend WithEvents TextBox204 As TextBox
+    Friend WithEvents CheckBox239 As CheckBox
+    Friend WithEvents CheckBox240 As CheckBox
+    Friend WithEvents TextBox205 As TextBox
+    Friend WithEvents TextBox206 As TextBox
+    Friend WithEvents TextBox207 As TextBox
+    Friend WithEvents CheckBox243 As CheckBox
+    Friend WithEvents CheckBox244 As CheckBox
+    Friend WithEvents TextBox208 As TextBox
+    Friend WithEvents Label249 As Label
+    Friend WithEvents TextBox209 As TextBox
+    Friend WithEvents TextBox211 As TextBox
+    Friend WithEvents TextBox212 As TextBox
+    Friend WithEvents TextBox213 As TextBox
+    Friend WithEvents TextBox214 As TextBox
+    Friend WithEvents CheckBox245 As CheckBox
+    Friend WithEvents CheckBox246 As CheckBox
+    Friend WithEvents CheckBox248 As CheckBox
+End Class

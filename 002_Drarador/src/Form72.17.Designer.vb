@@ -1,0 +1,55 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox249 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox250 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label253 As System.Windows.Forms.Label
+    Friend WithEvents Label254 As System.Windows.Forms.Label
+    Friend WithEvents Panel48 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton105 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton106 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox251 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox252 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox253 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox254 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label255 As System.Windows.Forms.Label
+    Friend WithEvents TabPage27 As System.Windows.Forms.TabPage
+    Friend WithEvents CheckBox255 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel49 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton107 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton108 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton109 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton110 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label256 As System.Windows.Forms.Label
+    Friend WithEvents TextBox215 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox256 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox258 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage28 As System.Windows.Forms.TabPage
+    Friend WithEvents Label257 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox61 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label258 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox62 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox260 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog3 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CheckBox261 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label259 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox262 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label260 As System.Windows.Forms.Label
+    Friend WithEvents SwitchButton1 As DevComponents.DotNetBar.Controls.SwitchButton
+    Friend WithEvents Panel50 As System.Windows.Forms.Panel
+    Friend WithEvents Panel51 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox216 As System.Windows.Forms.TextBox
+    Friend WithEvents Label261 As System.Windows.Forms.Label
+    Friend WithEvents Label262 As System.Windows.Forms.Label
+    Friend WithEvents ListBox9 As System.Windows.Forms.ListBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents TextBox34 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox97 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents Panel52 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton111 As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ListBox27 As System.Windows.Forms.ListBox
+    Friend WithEvents CheckBox222 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabControl11 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage29 As System.Windows.Forms.TabPage
+    Friend WithEvents Label235 As System.Windows.Forms.Label
+    Friend WithEvents Panel54 As System.Windows.Forms.Panel
+    Friend WithEvents RadioButton118 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton119 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton120 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label263 As System.Windows.Forms.Label
+    Friend WithEvents CheckedListBox8 As System.Windows.Forms.CheckedListBox
+    Friend WithEvents CheckBox229 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox227 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox228 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox231 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox232 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox234 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox257 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox259 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox235 As System.Windows.Forms.TextBox
+    Friend WithEvents Label264 As System.Windows.Forms.Label
+    Friend WithEvents TextBox236 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox237 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox239 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox240 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox270 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox271 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox272 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox274 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label265 As System.Windows.Forms.Label
+    Friend WithEvents Label267 As System.Windows.Forms.Label
+    Friend WithEvents TabPage30 As System.Windows.Forms.TabPage
+    Friend WithEvents Label268 As System.Windows.Forms.Label
+    Friend WithEvents TextBox241 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage31 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox231 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox233 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox242 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox229 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox230 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox238 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox242 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox238 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel56 As System.Windows.Forms.Panel
+    Friend WithEvents Panel55 As System.Windows.Forms.Panel
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents TextBox243 As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton121 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton122 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton123 As System.Windows.Forms.RadioButton
+End Class

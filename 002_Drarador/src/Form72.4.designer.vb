@@ -1,0 +1,51 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton17 As RadioButton
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents RadioButton13 As RadioButton
+    Friend WithEvents RadioButton15 As RadioButton
+    Friend WithEvents RadioButton14 As RadioButton
+    Friend WithEvents CheckBox41 As CheckBox
+    Friend WithEvents CheckBox96 As CheckBox
+    Friend WithEvents CheckBox43 As CheckBox
+    Friend WithEvents CheckBox45 As CheckBox
+    Friend WithEvents TextBox46 As TextBox
+    Friend WithEvents CheckBox55 As CheckBox
+    Friend WithEvents TextBox47 As TextBox
+    Friend WithEvents TextBox48 As TextBox
+    Friend WithEvents CheckBox56 As CheckBox
+    Friend WithEvents RadioButton37 As RadioButton
+    Friend WithEvents RadioButton38 As RadioButton
+    Friend WithEvents RadioButton39 As RadioButton
+    Friend WithEvents ComboBox25 As ComboBox
+    Friend WithEvents Label114 As Label
+    Friend WithEvents Panel23 As Panel
+    Friend WithEvents TabControl2 As TabControl
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents TextBox49 As TextBox
+    Friend WithEvents TextBox50 As TextBox
+    Friend WithEvents TextBox51 As TextBox
+    Friend WithEvents CheckBox44 As CheckBox
+    Friend WithEvents CheckBox71 As CheckBox
+    Friend WithEvents TextBox52 As TextBox
+    Friend WithEvents Label115 As Label
+    Friend WithEvents TextBox53 As TextBox
+    Friend WithEvents TextBox54 As TextBox
+    Friend WithEvents TextBox55 As TextBox
+    Friend WithEvents TextBox56 As TextBox
+    Friend WithEvents TextBox57 As TextBox
+    Friend WithEvents TextBox58 As TextBox
+    Friend WithEvents TextBox59 As TextBox
+    Friend WithEvents TextBox60 As TextBox
+    Friend WithEvents CheckBox110 As CheckBox
+    Friend WithEvents CheckBox111 As CheckBox
+    Friend WithEvents CheckBox112 As CheckBox
+    Friend WithEvents CheckBox113 As CheckBox
+    Friend WithEvents CheckBox114 As CheckBox
+    Friend WithEvents CheckBox115 As CheckBox
+    Friend WithEvents CheckBox116 As CheckBox
+    Friend WithEvents CheckBox117 As CheckBox
+    Friend WithEvents CheckBox118 As CheckBox
+    Friend WithEvents Label116 As Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox79 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox80 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox138 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox82 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox140 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl5 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage11 As System.Windows.Forms.TabPage
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents TextBox90 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox98 As System.Windows.Forms.TextBox
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox102 As System.Windows.Forms.TextBox
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents ListBox37 As System.Windows.Forms.ListBox
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox32 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents TextBox104 As System.Windows.Forms.TextBox
+    Friend WithEvents Label154 As System.Windows.Forms.Label
+    Friend WithEvents Label156 As System.Windows.Forms.Label
+    Friend WithEvents TextBox106 As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox40 As System.Windows.Forms.ListBox
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents Label158 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox33 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox107 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox34 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents Label160 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox35 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox108 As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox41 As System.Windows.Forms.ListBox
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents ListBox42 As System.Windows.Forms.ListBox
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Button106 As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents TextBox6 As TextBox
+    Friend WithEvents TextBox24 As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button105 As Button
+    Friend WithEvents TextBox83 As TextBox
+    Friend WithEvents TextBox84 As TextBox
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents TextBox85 As TextBox
+    Friend WithEvents TextBox86 As TextBox
+    Friend WithEvents TextBox87 As TextBox
+    Friend WithEvents CheckBox3 As CheckBox
+    Friend WithEvents CheckBox66 As CheckBox
+    Friend WithEvents TextBox88 As TextBox
+    Friend WithEvents Label79 As Label
+    Friend WithEvents TextBox89 As TextBox
+    Friend WithEvents TextBox91 As TextBox
+    Friend WithEvents TextBox93 As TextBox
+    Friend WithEvents TextBox94 As TextBox
+    Friend WithEvents TextBox95 As TextBox
+    Friend WithEvents CheckBox68 As CheckBox
+    Friend WithEvents CheckBox69 As CheckBox
+    Friend WithEvents CheckBox70 As CheckBox
+    Friend WithEvents CheckBox79 As CheckBox
+    Friend WithEvents CheckBox80 As CheckBox
+    Friend WithEvents ListBox3 As ListBox
+    Friend WithEvents RadioButton23 As RadioButton
+    Friend WithEvents RadioButton22 As RadioButton
+    Friend WithEvents RadioButton21 As RadioButton
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents TextBox92 As TextBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents TextBox96 As TextBox
+    Friend WithEvents CheckBox78 As CheckBox
+    Friend WithEvents CheckBox81 As CheckBox
+    Friend WithEvents TextBox100 As TextBox
+    Friend WithEvents Label82 As Label
+    Friend WithEvents TextBox105 As TextBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox109 As TextBox
+    Friend WithEvents TextBox110 As TextBox
+    Friend WithEvents TextBox112 As TextBox
+    Friend WithEvents CheckBox83 As CheckBox
+    Friend WithEvents CheckBox84 As CheckBox
+    Friend WithEvents CheckBox141 As CheckBox
+    Friend WithEvents CheckBox142 As CheckBox
+    Friend WithEvents TextBox25 As TextBox
+    Friend WithEvents CheckBox144 As CheckBox
+    Friend WithEvents TextBox113 As TextBox
+    Friend WithEvents CheckBox147 As CheckBox
+    Friend WithEvents TextBox99 As TextBox
+    Friend WithEvents CheckBox146 As CheckBox
+    Friend WithEvents TextBox97 As TextBox
+    Friend WithEvents CheckBox145 As CheckBox
+    Friend WithEvents Label130 As Label
+    Friend WithEvents TextBox122 As TextBox
+    Friend WithEvents CheckBox148 As CheckBox
+    Friend WithEvents TextBox118 As TextBox
+    Friend WithEvents TextBox119 As TextBox
+    Friend WithEvents TextBox120 As TextBox
+    Friend WithEvents Label124 As Label
+    Friend WithEvents TextBox121 As TextBox
+    Friend WithEvents TextBox117 As TextBox
+    Friend WithEvents TextBox116 As TextBox
+    Friend WithEvents TextBox115 As TextBox
+    Friend WithEvents Label84 As Label
+    Friend WithEvents TextBox114 As TextBox
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Label135 As Label
+    Friend WithEvents Label142 As Label
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Label165 As Label
+    Friend WithEvents Label166 As Label
+    Friend WithEvents Button10 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Label163 As Label
+    Friend WithEvents Label164 As Label
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Label162 As Label
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Label150 As Label
+    Friend WithEvents Label155 As Label
+    Friend WithEvents Button6 As Button
+    Friend WithEvents TextBox123 As TextBox
+    Friend WithEvents CheckBox149 As CheckBox
+    Friend WithEvents Label167 As Label
+End Class

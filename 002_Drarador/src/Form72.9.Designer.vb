@@ -1,0 +1,55 @@
+Partial Class Form72
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents Label168 As Label
+    Friend WithEvents Label169 As Label
+    Friend WithEvents TextBox124 As TextBox
+    Friend WithEvents ListBox4 As ListBox
+    Friend WithEvents Label170 As Label
+    Friend WithEvents ComboBox2 As ComboBox
+    Friend WithEvents TextBox125 As TextBox
+    Friend WithEvents CheckBox150 As CheckBox
+    Friend WithEvents CheckBox151 As CheckBox
+    Friend WithEvents TextBox126 As TextBox
+    Friend WithEvents Label171 As Label
+    Friend WithEvents ComboBox3 As ComboBox
+    Friend WithEvents Panel18 As Panel
+    Friend WithEvents Label172 As Label
+    Friend WithEvents ComboBox27 As ComboBox
+    Friend WithEvents Label173 As Label
+    Friend WithEvents Panel19 As Panel
+    Friend WithEvents RadioButton26 As RadioButton
+    Friend WithEvents RadioButton27 As RadioButton
+    Friend WithEvents RadioButton49 As RadioButton
+    Friend WithEvents Label174 As Label
+    Friend WithEvents Panel29 As Panel
+    Friend WithEvents RadioButton50 As RadioButton
+    Friend WithEvents RadioButton51 As RadioButton
+    Friend WithEvents RadioButton52 As RadioButton
+    Friend WithEvents Label175 As Label
+    Friend WithEvents CheckedListBox1 As CheckedListBox
+    Friend WithEvents Label176 As Label
+    Friend WithEvents CheckedListBox2 As CheckedListBox
+    Friend WithEvents RadioButton53 As RadioButton
+    Friend WithEvents Panel30 As Panel
+    Friend WithEvents TabControl6 As TabControl
+    Friend WithEvents TabPage14 As TabPage
+    Friend WithEvents Label177 As Label
+    Friend WithEvents CheckedListBox3 As CheckedListBox
+    Friend WithEvents CheckBox152 As CheckBox
+    Friend WithEvents TextBox127 As TextBox
+    Friend WithEvents TextBox128 As TextBox
+    Friend WithEvents CheckBox153 As CheckBox
+    Friend WithEvents TextBox129 As TextBox
+    Friend WithEvents CheckBox154 As CheckBox
+    Friend WithEvents TextBox130 As TextBox
+    Friend WithEvents CheckBox155 As CheckBox
+    Friend WithEvents TextBox131 As TextBox
+    Friend WithEvents TextBox132 As TextBox
+    Friend WithEvents CheckBox156 As CheckBox
+    Friend WithEvents CheckBox157 As CheckBox
+    Friend WithEvents TextBox133 As TextBox
+    Friend WithEvents TextBox134 As TextBox
+    Friend WithEvents TextBox135 As TextBox
+End Class

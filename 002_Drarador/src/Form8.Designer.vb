@@ -1,0 +1,49 @@
+Partial Class Form8
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents Label54 As Label
+    Friend WithEvents Label55 As Label
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button10 As Button
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Button13 As Button
+    Friend WithEvents Button14 As Button
+    Friend WithEvents Button17 As Button
+    Friend WithEvents Button18 As Button
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents GroupBox9 As GroupBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Button19 As Button
+    Friend WithEvents Label76 As Label
+    Friend WithEvents DomainUpDown1 As DomainUpDown
+    Friend WithEvents Label207 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents Label79 As Label
+    Friend WithEvents GroupBox11 As GroupBox
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Button20 As Button
+End Class

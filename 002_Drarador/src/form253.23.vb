@@ -1,0 +1,307 @@
+Imports System.Data.SqlClient
+
+
+Partial Public Class form253
+    Inherits Form
+
+    Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
+        Try
+            Dim print2 As Decimal, print3 As Decimal, print4 As Decimal, print5 As Decimal, print6 As Decimal, print7 As Decimal
+            Dim t1 As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            Dim t2 As String = ToolStripComboBox1.Text
+
+            strsql12 = "select * from treetable1 where mnumber = @kode or trem10 = @kode or trem11 = @kode "
+            data_adapter12 = New SqlDataAdapter(strsql12, CSUD)
+            data_adapter12.SelectCommand.Parameters.AddWithValue("@kode", i_kode & "")
+            data_set12 = New DataSet()
+            data_adapter12.Fill(data_set12)
+            kk12 = data_set12.Tables(0).Rows.Count - 1
+            If kk12 = "0" Then
+                data_row12 = data_set12.Tables(0).Rows(kk12)
+                If t2 = data_row12("unite1") Then
+                    If data_row12("pricing") = "0" Then
+                        print2 = data_row12("pro1")
+                        print3 = data_row12("pro2")
+                        print4 = data_row12("pro3")
+                        print5 = data_row12("pro4")
+                        print6 = data_row12("pro5")
+                        print7 = data_row12("pro6")
+                    ElseIf data_row12("pricing") = "1" Then
+                        strSQL10 = "select * from " & name2 & " where bdate <= '" & t1 & "' order by bdate,bkind,orderz"
+                        data_adapter10 = New SqlDataAdapter(strSQL10, CSUD)
+                        data_set10 = New DataSet()
+                        data_adapter10.Fill(data_set10)
+                        kk10 = data_set10.Tables(0).Rows.Count - 1
+                        If kk10 >= 0 Then
+                            data_row10 = data_set10.Tables(0).Rows(kk10)
+                            Dim mm2 As Decimal = data_row10("mmed")
+                            mm2 = CDbl(mm2)
+                            print2 = mm2 + ((mm2 * data_row12("pro1")) / 100)
+                            print3 = mm2 + ((mm2 * data_row12("pro2")) / 100)
+                            print4 = mm2 + ((mm2 * data_row12("pro3")) / 100)
+                            print5 = mm2 + ((mm2 * data_row12("pro4")) / 100)
+                            print6 = mm2 + ((mm2 * data_row12("pro5")) / 100)
+                            print7 = mm2 + ((mm2 * data_row12("pro6")) / 100)
+                        Else
+                            Dim mm2 As Decimal = "0"
+                            print2 = mm2 + ((mm2 * data_row12("pro1")) / 100)
+                            print3 = mm2 + ((mm2 * data_row12("pro2")) / 100)
+                            print4 = mm2 + ((mm2 * data_row12("pro3")) / 100)
+                            print5 = mm2 + ((mm2 * data_row12("pro4")) / 100)
+                            print6 = mm2 + ((mm2 * data_row12("pro5")) / 100)
+                            print7 = mm2 + ((mm2 * data_row12("pro6")) / 100)
+                        End If
+                    End If
+
+                    If aml = "1" Then
+                        print2 = print2 / TextBox1.Text.Trim()
+                        print3 = print3 / TextBox1.Text.Trim()
+                        print4 = print4 / TextBox1.Text.Trim()
+                        print5 = print5 / TextBox1.Text.Trim()
+                        print6 = print6 / TextBox1.Text.Trim()
+                        print7 = print7 / TextBox1.Text.Trim()
+                    End If
+
+                    ToolStripMenuItem1.Text = "جملة : " & CDbl(print2.ToString(countn))
+                    ToolStripMenuItem2.Text = "1/2 جملة : " & CDbl(print3.ToString(countn))
+                    ToolStripMenuItem3.Text = "موزع : " & CDbl(print4.ToString(countn))
+                    ToolStripMenuItem4.Text = "تصدير : " & CDbl(print5.ToString(countn))
+                    ToolStripMenuItem5.Text = "مفرق : " & CDbl(print6.ToString(countn))
+                    ToolStripMenuItem6.Text = "مستهلك : " & CDbl(print7.ToString(countn))
+                    ToolStripMenuItem7.Text = "رصيد الكمية : " & Jard_list(i_kode, t1, 1)
+                ElseIf t2 = data_row12("unite2") Then
+                    If data_row12("pricing") = "0" Then
+                        print2 = data_row12("trem12")
+                        print3 = data_row12("trem13")
+                        print4 = data_row12("trem14")
+                        print5 = data_row12("trem15")
+                        print6 = data_row12("trem16")
+                        print7 = data_row12("trem17")
+                    ElseIf data_row12("pricing") = "1" Then
+                        strSQL10 = "select * from " & name2 & " where bdate <= '" & t1 & "' order by bdate,bkind,orderz"
+                        data_adapter10 = New SqlDataAdapter(strSQL10, CSUD)
+                        data_set10 = New DataSet()
+                        data_adapter10.Fill(data_set10)
+                        kk10 = data_set10.Tables(0).Rows.Count - 1
+                        If kk10 >= 0 Then
+                            data_row10 = data_set10.Tables(0).Rows(kk10)
+                            Dim mm2 As Decimal = data_row10("mmed")
+                            mm2 = CDbl(mm2)
+                            print2 = mm2 + ((mm2 * data_row12("trem12")) / 100)
+                            print3 = mm2 + ((mm2 * data_row12("trem13")) / 100)
+                            print4 = mm2 + ((mm2 * data_row12("trem14")) / 100)
+                            print5 = mm2 + ((mm2 * data_row12("trem15")) / 100)
+                            print6 = mm2 + ((mm2 * data_row12("trem16")) / 100)
+                            print7 = mm2 + ((mm2 * data_row12("trem17")) / 100)
+                        Else
+                            Dim mm2 As Decimal = "0"
+                            print2 = mm2 + ((mm2 * data_row12("trem12")) / 100)
+                            print3 = mm2 + ((mm2 * data_row12("trem13")) / 100)
+                            print4 = mm2 + ((mm2 * data_row12("trem14")) / 100)
+                            print5 = mm2 + ((mm2 * data_row12("trem15")) / 100)
+                            print6 = mm2 + ((mm2 * data_row12("trem16")) / 100)
+                            print7 = mm2 + ((mm2 * data_row12("trem17")) / 100)
+                        End If
+                    End If
+
+                    If aml = "1" Then
+                        print2 = print2 / TextBox1.Text.Trim()
+                        print3 = print3 / TextBox1.Text.Trim()
+                        print4 = print4 / TextBox1.Text.Trim()
+                        print5 = print5 / TextBox1.Text.Trim()
+                        print6 = print6 / TextBox1.Text.Trim()
+                        print7 = print7 / TextBox1.Text.Trim()
+                    End If
+
+                    ToolStripMenuItem1.Text = "جملة : " & CDbl(print2.ToString(countn))
+                    ToolStripMenuItem2.Text = "1/2 جملة : " & CDbl(print3.ToString(countn))
+                    ToolStripMenuItem3.Text = "موزع : " & CDbl(print4.ToString(countn))
+                    ToolStripMenuItem4.Text = "تصدير : " & CDbl(print5.ToString(countn))
+                    ToolStripMenuItem5.Text = "مفرق : " & CDbl(print6.ToString(countn))
+                    ToolStripMenuItem6.Text = "مستهلك : " & CDbl(print7.ToString(countn))
+                    ToolStripMenuItem7.Text = "رصيد الكمية : " & Jard_list(i_kode, t1, data_row12("sub1"))
+                ElseIf t2 = data_row12("unite3") Then
+                    If data_row12("pricing") = "0" Then
+                        print2 = data_row12("trem18")
+                        print3 = data_row12("trem19")
+                        print4 = data_row12("trem20")
+                        print5 = data_row12("trem21")
+                        print6 = data_row12("trem22")
+                        print7 = data_row12("trem23")
+                    ElseIf data_row12("pricing") = "1" Then
+                        strSQL10 = "select * from " & name2 & " where bdate <= '" & t1 & "' order by bdate,bkind,orderz"
+                        data_adapter10 = New SqlDataAdapter(strSQL10, CSUD)
+                        data_set10 = New DataSet()
+                        data_adapter10.Fill(data_set10)
+                        kk10 = data_set10.Tables(0).Rows.Count - 1
+                        If kk10 >= 0 Then
+                            data_row10 = data_set10.Tables(0).Rows(kk10)
+                            Dim mm2 As Decimal = data_row10("mmed")
+                            mm2 = CDbl(mm2)
+                            print2 = mm2 + ((mm2 * data_row12("trem18")) / 100)
+                            print3 = mm2 + ((mm2 * data_row12("trem19")) / 100)
+                            print4 = mm2 + ((mm2 * data_row12("trem20")) / 100)
+                            print5 = mm2 + ((mm2 * data_row12("trem21")) / 100)
+                            print6 = mm2 + ((mm2 * data_row12("trem22")) / 100)
+                            print7 = mm2 + ((mm2 * data_row12("trem23")) / 100)
+                        Else
+                            Dim mm2 As Decimal = "0"
+                            print2 = mm2 + ((mm2 * data_row12("trem18")) / 100)
+                            print3 = mm2 + ((mm2 * data_row12("trem19")) / 100)
+                            print4 = mm2 + ((mm2 * data_row12("trem20")) / 100)
+                            print5 = mm2 + ((mm2 * data_row12("trem21")) / 100)
+                            print6 = mm2 + ((mm2 * data_row12("trem22")) / 100)
+                            print7 = mm2 + ((mm2 * data_row12("trem23")) / 100)
+                        End If
+                    End If
+
+                    If aml = "1" Then
+                        print2 = print2 / TextBox1.Text.Trim()
+                        print3 = print3 / TextBox1.Text.Trim()
+                        print4 = print4 / TextBox1.Text.Trim()
+                        print5 = print5 / TextBox1.Text.Trim()
+                        print6 = print6 / TextBox1.Text.Trim()
+                        print7 = print7 / TextBox1.Text.Trim()
+                    End If
+
+                    ToolStripMenuItem1.Text = "جملة : " & CDbl(print2.ToString(countn))
+                    ToolStripMenuItem2.Text = "1/2 جملة : " & CDbl(print3.ToString(countn))
+                    ToolStripMenuItem3.Text = "موزع : " & CDbl(print4.ToString(countn))
+                    ToolStripMenuItem4.Text = "تصدير : " & CDbl(print5.ToString(countn))
+                    ToolStripMenuItem5.Text = "مفرق : " & CDbl(print6.ToString(countn))
+                    ToolStripMenuItem6.Text = "مستهلك : " & CDbl(print7.ToString(countn))
+                    ToolStripMenuItem7.Text = "رصيد الكمية : " & Jard_list(i_kode, t1, data_row12("sub2"))
+                End If
+
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2545")
+        End Try
+    End Sub
+
+    Public Function Gprofit()
+
+        Try
+            Dim t2, t22, t3, t4 As String
+            Dim t1 As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+
+            Lap_datagridveiw1()
+
+            Dim uni1 As String, uni2 As String, uni3 As String
+            Dim prof, buy, s1, s2 As Decimal
+            Dim iimale As Decimal = "0"
+
+            ListBox1.Items.Clear()
+
+            For i As Integer = "0" To cr11
+                Try
+                    t2 = DataGridView1.Rows(i).Cells("Column7").Value.ToString()
+                    t22 = DataGridView1.Rows(i).Cells("Column1").Value.ToString()
+                    t4 = DataGridView1.Rows(i).Cells("Column4").Value.ToString()
+                    If t22 = "" Then
+                        pio = "1"
+                    Else
+                        pio = "0"
+                    End If
+                Catch ex As Exception
+                    pio = "1"
+                End Try
+
+                If pio <> "1" Then
+
+                    strsql11 = "select * from treetable1 where mnumber = @kode or trem10 = @kode or trem11 = @kode "
+                    data_adapter11 = New SqlDataAdapter(strsql11, CSUD)
+                    data_adapter11.SelectCommand.Parameters.AddWithValue("@kode", t22 & "")
+                    data_set11 = New DataSet()
+                    data_adapter11.Fill(data_set11)
+                    kk11 = data_set11.Tables(0).Rows.Count - 1
+                    If kk11 = "0" Then
+                        data_row11 = data_set11.Tables(0).Rows(kk11)
+                        t3 = data_row11("mcom")
+                        t3 = Modify_table(t3)
+                        t3 = Modify_table(t3)
+                        t3 = Modify_table(t3)
+                        uni1 = data_row11("unite1")
+                        uni2 = data_row11("unite2")
+                        uni3 = data_row11("unite3")
+                        s1 = data_row11("sub1")
+                        s2 = data_row11("sub2")
+
+                        If Lode_inv = "L" Then
+                            strSQL3 = "select top 1 * from " & t3 & " where bdate <='" + t1 + "' or bdate <='" + t1 + "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
+                        Else
+                            strSQL3 = "select top 1 * from " & t3 & " where bdate <='" + t1 + "' order by bdate DESC,orderz DESC"
+                        End If
+                        data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
+                        data_set3 = New DataSet()
+                        data_adapter3.Fill(data_set3)
+                        da3 = data_set3.Tables(0).Rows.Count - 1
+                        If da3 < 0 Then
+                            buy = "0"
+                        Else
+                            data_row3 = data_set3.Tables(0).Rows(da3)
+                            buy = CDbl(data_row3("mmed"))
+                        End If
+
+                        If aml = "1" Then
+                            buy = buy * TextBox1.Text.Trim()
+                        End If
+
+                        If uni1 = t4 Then
+                            buy = CDbl(buy * 1)
+                        ElseIf uni2 = t4 Then
+                            buy = CDbl(buy * s1)
+                        ElseIf uni3 = t4 Then
+                            buy = CDbl(buy * s2)
+                        End If
+
+                        prof = t2 - buy
+                        prof = CDbl(prof.ToString(countn))
+
+
+                        prof = prof * DataGridView1.Rows(i).Cells("Column3").Value.ToString()
+                        ListBox1.Items.Add(prof)
+                        iimale = CDbl(iimale + prof)
+                    End If
+                End If
+55:             Continue For
+            Next
+
+            iimale = CDbl(iimale.ToString(countn))
+            Return iimale
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2550")
+        End Try
+
+    End Function
+
+    Public Function Jard_list(t1 As String, t2 As String, t3 As Decimal)
+
+        Try
+            Dim mcom As String
+
+            Dim strsql As String = "select * from treetable1 where mnumber = @kode or trem10 = @kode or trem11 = @kode "
+            data_adapter3 = New SqlDataAdapter(strsql, CSUD)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@kode", i_kode & "")
+            data_set3 = New DataSet()
+            data_adapter3.Fill(data_set3)
+            kk3 = data_set3.Tables(0).Rows.Count - 1
+            If kk3 = "0" Then
+                data_row3 = data_set3.Tables(0).Rows(kk3)
+                mcom = data_row3("mcom")
+
+                Dim jbb As Decimal = Val(data_row3("trem34"))
+
+                jbb = jbb / t3
+
+                jbb = CDbl(jbb.ToString(countn))
+                Return jbb
+            Else
+                Return CDec("0")
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2544")
+        End Try
+    End Function
+
+End Class
