@@ -31,13 +31,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Methods Programmers"
-    ''' <summary>
-    ''' Wraps the name in brackets and doubles any closing bracket so it cannot end the quoted name
-    ''' early, for example a]b becomes [a]]b]. A null name does not throw here.
-    ''' </summary>
-    Private Shared Function QuoteTableName(ByVal table_name As String) As String
-        Return "[" & If(table_name, "").Replace("]", "]]") & "]"
-    End Function
 
     Public Sub insert_table56(ByVal table_name As String) 'create table function name
 

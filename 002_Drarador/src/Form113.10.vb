@@ -23,7 +23,6 @@ Partial Public Class Form113
     Dim strSQL16, strSQL As String
     Dim na, nu, rad, nhn, kk16 As Integer
     Dim row_num As Integer
-    Dim ch As Integer
     Dim perhas As Decimal
     Dim nemser As String
     Dim nt As String

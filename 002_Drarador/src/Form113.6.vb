@@ -22,7 +22,7 @@ Partial Public Class Form113
     Dim level As Integer
     Dim level1 As Integer
     Dim des As String, fffra As String
-    Dim did As String, did1 As String, useid As Integer
+    Dim did As String, did1 As String
     ''' <summary>
     ''' Renames an account code in the taa02, taa12, taa16 and taa26 columns of the account's ledger
     ''' table. Each column gets its own query pass, and rows are changed one at a time by serial.

@@ -367,7 +367,6 @@ Partial Public Class Form123
     ''' or cloned first.
     ''' </summary>
     Dim name_node, name_node1, name_node2, name_node3, name_node4, name_node5, name_node6 As TreeNode
-    Dim nfff1 As Integer
 
     ''' <summary>
     ''' This is a reference to a node. Changing the node through this field also changes it wherever

@@ -5,24 +5,6 @@ Partial Public Class Form132
 #Region "Sub Insert Table"
 
     ''' <summary>
-    ''' Quotes the only caller-supplied piece of each CREATE TABLE statement below; all column lists
-    ''' are fixed literals. It is Shared because it reads no form state.
-    ''' </summary>
-    Private Shared Function QuoteTableName(ByVal table_name As String) As String
-        ' Every dot is taken as a separator between name parts. A single table name that itself
-        ' contains a dot is therefore split and quoted as separate parts, not kept as one
-        ' identifier.
-        Dim parts() As String = table_name.Split("."c)
-        For i As Integer = 0 To parts.Length - 1
-            ' Doubling every closing bracket keeps it inside the delimited identifier. For
-            ' example, "dbo.a]b" becomes "[dbo].[a]]b]", so a bracket in the name cannot end the
-            ' identifier early and let further SQL text through.
-            parts(i) = "[" & parts(i).Replace("]", "]]") & "]"
-        Next
-        Return String.Join(".", parts)
-    End Function
-
-    ''' <summary>
     ''' Creates the accounting layout, with an identity serial that starts at 1 and rises by 1 per
     ''' row. Amounts such as gsum are varchar, so any sum or numeric sort must convert them first.
     ''' The layout matches insert_table161 with bnumber, kind and mrk added at the end.

@@ -787,19 +787,15 @@ Partial Public Class Form167
     Dim pr_un1 As Decimal
     Dim unit_2 As Decimal
 
-    Dim ttr As Integer
     Dim d_mklfa As String
     Dim C_mklfa As String
     Dim sa12 As Decimal
     Dim dr12 As Integer
     Dim raes As Integer
     Dim txt_62 As String
-    Dim tgbn As Integer
     Dim mmma As Decimal
-    Dim unt_us As Integer
     Dim vat_k As Integer
     Dim tut_01 As Integer
-    Dim dg_doo As Integer
 
 
     ''' <summary>

@@ -84,22 +84,13 @@ Partial Public Class Form177
 
     ''' <summary>
     ''' Class-level Dim fields are Private and start as Nothing. A Fill or Update call on an
-    ''' adapter, or a read from a data set, before it has been created throws
+    ''' adapter before it has been created throws
     ''' NullReferenceException. Each object stays alive for the life of the form and keeps whatever
     ''' the last handler to use it left there.
     ''' </summary>
     Dim data_adapter37, data_adapter23, data_adapter101, data_adapter100, data_adapter89, data_adapter36, data_adapter35, data_adapter34, data_adapter33, data_adapter32, data_adapter31, data_adapter30, data_adapter22 As SqlDataAdapter
     Dim data_adapter21, data_adapter20, data_adapter19, data_adapter18, data_adapter17, data_adapter16, data_adapter15, data_adapter14, data_adapter13, data_adapter12, data_adapter11, data_adapter10 As SqlDataAdapter
     Dim data_adapter9, data_adapter8, data_adapter7, data_adapter6, data_adapter5, data_adapter4, data_adapter3, data_adapter As SqlDataAdapter
-    Dim data_set35 As DataSet
-    Dim data_set34 As DataSet
-    Dim data_set33 As DataSet
-    Dim data_set31 As DataSet
-    Dim data_set32 As DataSet
-    Dim data_set30 As DataSet
-    Dim data_set22 As DataSet
-    Dim data_set21, data_set20, data_set19, data_set18, data_set17, data_set16, data_set15, data_set14, data_set13, data_set12, data_set11, data_set10 As DataSet
-    Dim data_set9, data_set8, data_set7, data_set6, data_set5, data_set4, data_set3, data_set As DataSet
     Dim data_row37, data_row10, data_row101, data_row23, data_row100, data_row89, data_row36, data_row35, data_row34, data_row33, data_row32, data_row31, data_row30, data_row22 As DataRow
     Dim data_row21, data_row20, data_row19, data_row18, data_row17, data_row16, data_row15, data_row14, data_row12, data_row11, data_row13 As DataRow
     Dim data_row9, data_row8, data_row7, data_row6, data_row5, data_row4, data_row3, data_row As DataRow
@@ -119,7 +110,6 @@ Partial Public Class Form177
     Dim rd1 As String
 
     Dim data_adapter24 As SqlDataAdapter
-    Dim data_set24 As DataSet
     Dim data_row24 As DataRow
     Dim kk24 As Integer
     Dim strSQL24 As String
@@ -128,11 +118,9 @@ Partial Public Class Form177
     Dim mjme, mjmer As Decimal
     Dim strSQL1, strSQL13 As String
     Dim data_adapter2 As SqlDataAdapter
-    Dim data_set2 As DataSet
     Dim data_row2 As DataRow
     Dim kk2 As Integer
     Dim data_adapter1 As SqlDataAdapter
-    Dim data_set1 As DataSet
     Dim query1, wd1, wd2, wd3 As String
     Dim bd, bc, balance, cost, mjme1, mjmer1, mjmek As Decimal
     Dim da1, kk1, lap1, halh, uu, ron As Integer

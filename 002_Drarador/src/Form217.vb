@@ -203,8 +203,6 @@ Partial Public Class Form217
     Dim dsd1, first, level, level1, msg1 As Integer
     Dim des, sto, wayp, matnamex, discou, date_ss, old_name, gm_center, gm_discount, gm_tran, dates As String
 
-    Dim ch1, gr, amok, amok1, rtty, rtty8, rtty9, ado, dao, rw, rw111, kkshow As Integer
-    Dim hoo1, doa, diskin As Integer
     Dim ddd, dd1, dd2, dd, TEXTLIST, dname, lan As String
     Dim fath_farac, fath_name As String
     Dim eei, dmad_teb, now_row As Integer
@@ -229,12 +227,6 @@ Partial Public Class Form217
     Dim n As Integer
     Dim l As Integer
     Dim XV As Integer
-    Dim lin As Integer
-    Dim yy As Integer
-    Dim cr11 As Integer
-    Dim nat1 As String
-    Dim fouc As String
-    Dim add As String
     Dim iw, ia, ib, cr1, x, ff, yn, xn, ty, bt, kk As Integer
     Dim mow_data1_row, dotext As Integer
     Dim bi, bbi, bib, bbii, prof, c, d As Decimal
@@ -253,15 +245,12 @@ Partial Public Class Form217
     Dim qq, d_price As Decimal
     Dim i2, rj, haskind As Integer
     Dim n22, n23, nklf, dateh As String
-    Dim redo As Integer
     ''' <summary>
     ''' A ListViewItem can belong to only one ListView at a time, and adding the same instance twice
     ''' throws ArgumentException. Assign a new item to this field before each Add.
     ''' </summary>
     Dim item As ListViewItem
     Dim mtt1, mtt2, mtt3, mtt4, mtt5, mtt6, mtt7, mtt8, mtt9 As String
-    Dim doww As Integer
-    Dim add_fa As Integer
     Dim box1, scub, box3, decl, paypay As String
     Dim m_count1, m_count11, m_count2, m_count3, nm, m_count4 As String
     Dim mmed, per, aamount, per1 As Decimal
@@ -292,19 +281,16 @@ Partial Public Class Form217
     Dim n_0, n_1 As String
     Dim pio As Integer
     Dim cr12 As Integer
-    Dim drd As Integer
     Dim doun As Integer
     Dim defaa1 As Integer
     Dim clos1 As Integer
     Dim depk As Integer
     Dim acc11, box222, dt2, temp1 As String
-    Dim dkyf As Integer
     Dim from_row, to_row, row_voice As Integer
     ''' <summary>
     ''' Boolean fields start as False.
     ''' </summary>
     Dim new_page As Boolean
-    Dim snnb3 As String
     Dim r1_n2 As String
     Dim r1_n1 As String
     Dim l_u_nm1 As String
@@ -328,10 +314,7 @@ Partial Public Class Form217
     Dim dr12 As Integer
     Dim raes As Integer
     Dim txt_62 As String
-    Dim add_fa11 As Integer
     Dim Delivery_inv As String
-    Dim tgbn As Integer
     Dim serch_name1 As String
-    Dim serch1 As Integer
     Dim sub2, sub3 As Decimal
 End Class

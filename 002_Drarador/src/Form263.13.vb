@@ -23,8 +23,6 @@ Partial Public Class Form263
     Dim now_orderz As String
     Dim r As Integer
     Dim acount_exist As Integer
-    Dim ado As Integer
-    Dim dao As Integer
     Dim kk As Integer
     Dim datese22 As String
     Dim msg2 As Integer

@@ -7,7 +7,6 @@ Partial Public Class Form263
     Dim data_row22 As DataRow
     Dim kk22 As Integer
     Dim query22 As String
-    Dim hoo1 As Integer
 
     Private Sub TextBox20_TextChanged(sender As Object, e As EventArgs) Handles TextBox20.TextChanged
         Try

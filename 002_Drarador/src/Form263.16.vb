@@ -13,7 +13,6 @@ Partial Public Class Form263
     Dim data_adapter39 As SqlDataAdapter
     Dim data_row39 As DataRow
     Dim kk39 As Integer
-    Dim amok, amok1 As Integer
     Dim ul As Decimal
     Dim ll As Decimal
     Dim qq As Decimal

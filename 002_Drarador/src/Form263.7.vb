@@ -7,7 +7,6 @@ Partial Public Class Form263
     Dim data_row25 As DataRow
     Dim kk25, kk4 As Integer
     Dim dd, datese_vat As String
-    Dim cr11 As Integer
     Dim cr12 As Integer
     Dim d As Decimal
     Private Sub Button16_Click(sender As System.Object, e As System.EventArgs) Handles Button16.Click

@@ -253,19 +253,6 @@ Partial Public Class Form62
     ''' </summary>
     Private data_adapter23, data_adapter22, data_adapter21, data_adapter20, data_adapter14, data_adapter191, data_adapter33, data_adapter, data_adapter2, data_adapter4, data_adapter5, data_adapter6, data_adapter7, data_adapter8, data_adapter9, data_adapter10, data_adapter11, data_adapter12, data_adapter13, data_adapter15, data_adapter16, data_adapter17, data_adapter18, data_adapter19 As SqlClient.SqlDataAdapter
     ''' <summary>
-    ''' Each DataSet is Nothing until it is created. A Fill call adds its table to the DataSet it is
-    ''' given and does not affect the others listed here.
-    ''' </summary>
-    Private data_set1 As System.Data.DataSet
-    Private data_set4 As System.Data.DataSet
-    Private data_set6 As System.Data.DataSet
-    Private data_set8 As System.Data.DataSet
-    Private data_set10 As System.Data.DataSet
-    Private data_set12 As System.Data.DataSet
-    Private data_set15 As System.Data.DataSet
-    Private data_set17 As System.Data.DataSet
-    Private data_set19 As System.Data.DataSet
-    ''' <summary>
     ''' A DataRow field points at one row of one table. Refilling or replacing that table does not
     ''' move the reference to the new data.
     ''' </summary>

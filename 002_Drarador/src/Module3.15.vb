@@ -9,8 +9,6 @@ Module Module3
     Dim kk2, kk1 As Integer
     Dim strSQL2 As String
     Dim oCmd As SqlCommand
-    Dim data_set2 As DataSet
-    Dim data_set1 As DataSet
 
     Sub insert_table2331(ByVal table_name As String) '' create table ---32
 
