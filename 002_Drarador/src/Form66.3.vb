@@ -188,7 +188,7 @@ Partial Public Class Form66
             End If
             lode_comb5()
             If ttranim1 = "rr" Then
-                ListView2.RightToLeft = Windows.Forms.RightToLeft.No
+                ListView2.RightToLeft = System.Windows.Forms.RightToLeft.No
 
             End If
             Form_Load66 = 0
