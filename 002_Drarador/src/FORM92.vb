@@ -427,8 +427,8 @@ Public Class Form92
 
     End Sub
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        Dim form As New Form34
-        ' Form34 opens only while m_count is 0; this form closes either way.
+        Dim form As New Form72
+        ' Form72 opens only while m_count is 0; this form closes either way.
         If m_count = 0 Then
             form.Show()
         End If

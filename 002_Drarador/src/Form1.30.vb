@@ -428,7 +428,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonItem0404_Click(sender As Object, e As EventArgs) Handles ButtonItem0404.Click
-        Dim myform As New Form50()
+        Dim myform As New FORM92()
         Call Label109_MouseMove(sender, Nothing)
 
         myform.Show()
@@ -472,7 +472,7 @@ Partial Public Class Form1
         ' Unlike the other checks, access here needs ucss to equal 1; any other value, not just 0,
         ' is refused.
         If ucss = 1 Then
-            Dim myform As New Form119()
+            Dim myform As New Form143()
             myform.Show()
         Else
             MsgBox("عذراً لاتملك صلاحية الدخول لهذه الفاتورة", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")

@@ -146,7 +146,7 @@ Partial Public Class Form1
     Private Sub ButtonItem0606_Click(sender As Object, e As EventArgs) Handles ButtonItem0606.Click
         Label68_MouseMove(sender, Nothing)
 
-        Dim Form40_6 As New Form40
+        Dim Form40_6 As New Form100
 
         If umovers = "0" Then
             Label120.Text = "أنت لا تملك صلاحية فتح زيادة المواد"
@@ -299,7 +299,7 @@ Partial Public Class Form1
 
     Private Sub ButtonItem0703_Click(sender As Object, e As EventArgs) Handles ButtonItem0703.Click
         Label55_MouseMove(sender, Nothing)
-        Dim Form42_1 As New Form42
+        Dim Form42_1 As New Form33
         If uashows = "0" Then
             Label120.Text = "أنت لا تملك صلاحية فتح كشف الحساب"
             GroupBox5.Visible = True
@@ -368,12 +368,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonItem108_Click(sender As Object, e As EventArgs) Handles ButtonItem108.Click
-        Dim Form219_1 As New Form219
+        Dim Form219_1 As New Form117
         Form219_1.Show()
     End Sub
 
     Private Sub ButtonItem4_Click(sender As Object, e As EventArgs) Handles ButtonItem4.Click
-        Dim Form220_1 As New Form220
+        Dim Form220_1 As New Form210
         Form220_1.Show()
     End Sub
 
@@ -383,12 +383,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonItem26_Click(sender As Object, e As EventArgs) Handles ButtonItem26.Click
-        Dim Form223_1 As New Form223
+        Dim Form223_1 As New Form243
         Form223_1.Show()
     End Sub
 
     Private Sub ButtonItem109_Click(sender As Object, e As EventArgs) Handles ButtonItem109.Click
-        Dim Form222_1 As New Form222
+        Dim Form222_1 As New Form150
         Form222_1.Show()
     End Sub
 
@@ -617,7 +617,7 @@ Partial Public Class Form1
 
     End Sub
     Private Sub ButtonItem117_Click(sender As Object, e As EventArgs) Handles ButtonItem117.Click
-        Dim Form229_1 As New Form229
+        Dim Form229_1 As New Form152
         Form229_1.Show()
     End Sub
     Private Sub ButtonItem118_Click(sender As Object, e As EventArgs) Handles ButtonItem118.Click

@@ -59,7 +59,7 @@ Partial Public Class Form1
         f.Show()
     End Sub
     Private Sub ButtonItem48_Click(sender As Object, e As EventArgs) Handles ButtonItem48.Click
-        Dim f As New Form159
+        Dim f As New Form154
         f.Show()
     End Sub
     Private Sub ButtonItem49_Click(sender As Object, e As EventArgs) Handles ButtonItem49.Click
@@ -118,7 +118,7 @@ Partial Public Class Form1
         f.Show()
     End Sub
     Private Sub ButtonItem59_Click(sender As Object, e As EventArgs) Handles ButtonItem59.Click
-        Dim f As New Form178
+        Dim f As New Form145
         f.Show()
     End Sub
     Private Sub ButtonItem60_Click(sender As Object, e As EventArgs) Handles ButtonItem60.Click

@@ -45,7 +45,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonItem76_Click(sender As Object, e As EventArgs) Handles ButtonItem76.Click
-        Dim newk As New Form202
+        Dim newk As New Form109
 
         newk.Show()
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class Form1
 
     Private Sub ButtonItem78_Click(sender As Object, e As EventArgs) Handles ButtonItem78.Click
         ' Each click creates a new non-modal instance, so repeated clicks open several windows.
-        Dim form26 = New Form26()
+        Dim form26 = New Form127()
         form26.Show()
 
     End Sub
@@ -230,7 +230,7 @@ Partial Public Class Form1
     Private Sub ButtonItem97_Click(sender As Object, e As EventArgs) Handles ButtonItem97.Click
 
 
-        Dim form53 = New Form53()
+        Dim form53 = New Form141()
         form53.Show()
 
     End Sub

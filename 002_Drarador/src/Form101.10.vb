@@ -403,11 +403,11 @@ Partial Public Class Form101
     End Sub
 
     ''' <summary>
-    ''' Opens Form34 before closing this form, so the new window is already shown when this one
+    ''' Opens Form72 before closing this form, so the new window is already shown when this one
     ''' goes.
     ''' </summary>
     Private Sub Label75_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label75.Click
-        Dim x As New Form34
+        Dim x As New Form72
         x.Show()
         Me.Close()
 

@@ -171,10 +171,10 @@ Partial Public Class Form106
                 Dim fm As New Form176
                 fm.Show()
             ElseIf mycase = "طلبية نقدي" Then
-                Dim fm As New Form119
+                Dim fm As New Form143
                 fm.Show()
             ElseIf mycase = "طلبية آجل" Then
-                Dim fm As New Form119
+                Dim fm As New Form143
                 fm.Show()
             End If
 

@@ -44,9 +44,9 @@ Partial Public Class Form12
     End Sub
 
     Private Sub Label75_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label75.Click
-        Dim LINESET As Form34
-        LINESET = New Form34
-        ' Form34 is always constructed, but shown only while m_count is 0; this form closes either
+        Dim LINESET As Form72
+        LINESET = New Form72
+        ' Form72 is always constructed, but shown only while m_count is 0; this form closes either
         ' way.
         If m_count = 0 Then
             LINESET.Show()

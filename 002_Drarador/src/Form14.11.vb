@@ -440,7 +440,7 @@ Partial Public Class Form14
     ''' The new form is shown modelessly, so Close runs right away on this one.
     ''' </summary>
     Private Sub Label75_Click(sender As Object, e As EventArgs) Handles Label75.Click
-        Dim F1 As New Form34
+        Dim F1 As New Form72
         F1.Show()
         Close()
 

@@ -36,7 +36,7 @@ Partial Public Class Form152
         ' Form252 uses a narrower list than the three buttons above: three of the same values, not
         ' five.
         If tarkhname = "ياسر نبيل منصور" Or tarkhname = "Master" Or tarkhname = "قسم المحاسبة 1" Then
-            Dim MyForm252 As New Form252
+            Dim MyForm252 As New Form162
             MyForm252.Show()
         End If
     End Sub

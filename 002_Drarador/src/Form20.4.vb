@@ -528,10 +528,10 @@ Partial Public Class Form20
     End Sub
 
     ''' <summary>
-    ''' Opens Form34 before this form closes, so the new screen exists first.
+    ''' Opens Form72 before this form closes, so the new screen exists first.
     ''' </summary>
     Private Sub Label75_Click(sender As Object, e As EventArgs) Handles Label75.Click
-        Dim form = New Form34
+        Dim form = New Form72
         form.Show()
         Me.Close()
     End Sub

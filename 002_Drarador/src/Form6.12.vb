@@ -573,12 +573,12 @@ Partial Public Class Form6
     End Sub
 
     ''' <summary>
-    ''' Form34 is a new instance. It is shown before this form closes, and nothing entered here is
+    ''' Form72 is a new instance. It is shown before this form closes, and nothing entered here is
     ''' passed to it.
     ''' </summary>
     Private Sub Label75_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label75.Click
 
-        Dim af As New Form34
+        Dim af As New Form72
 
         af.Show()
         Me.Close()

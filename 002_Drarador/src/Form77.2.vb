@@ -437,8 +437,8 @@ Partial Public Class Form77
         End Try
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim forma As New Form34
-        ' Form34 opens only when m_count is 0. This form closes in either case.
+        Dim forma As New Form72
+        ' Form72 opens only when m_count is 0. This form closes in either case.
         If m_count = 0 Then forma.Show()
         Me.Close()
     End Sub

@@ -680,10 +680,10 @@ Partial Public Class Form8
     End Sub
 
     ''' <summary>
-    ''' A new Form34 is shown without blocking, and then this form closes.
+    ''' A new Form72 is shown without blocking, and then this form closes.
     ''' </summary>
     Private Sub Label75_Click(sender As Object, e As EventArgs) Handles Label75.Click
-        Dim f34 As New Form34
+        Dim f34 As New Form72
         f34.Show()
         Me.Close()
 

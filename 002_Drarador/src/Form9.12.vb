@@ -79,7 +79,7 @@ Partial Public Class Form9
     Private Sub Label75_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label75.Click
 
 
-        Dim x As New Form34
+        Dim x As New Form72
         x.Show()
         Me.Close()
     End Sub

@@ -112,7 +112,7 @@ Partial Public Class Form90
     End Sub
 
     Private Sub Label75_Click(sender As Object, e As EventArgs) Handles Label75.Click
-        Dim f As New Form34
+        Dim f As New Form72
         ' The next form is shown before this one closes.
         f.Show()
         Me.Close()

@@ -162,10 +162,10 @@ Partial Public Class Form98
     End Sub
 
     ''' <summary>
-    ''' Opens Form34 and closes this form.
+    ''' Opens Form72 and closes this form.
     ''' </summary>
     Private Sub Label75_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label75.Click
-        Dim x As New Form34
+        Dim x As New Form72
         x.Show()
         Me.Close()
 
