@@ -955,10 +955,10 @@ reso:
                             insert_table49("regestration")
                             insert_table68("bak")
                             insert_table69("sys")
-                            insert_recordr("sys", 1, 0, 1, 0, 1, 1, 1, 0, 1, 0)
+                            insert_record10("sys", 1, 0, 1, 0, 1, 1, 1, 0, 1, 0)
                             insert_table71("tbt")
 
-                            insert_recordr("tbt", "", "", "", "", "", "", "", "", "", "")
+                            insert_record10("tbt", "", "", "", "", "", "", "", "", "", "")
 
                         Else
 
@@ -984,7 +984,7 @@ reso:
                             End If
                         Catch ex As Exception
                             insert_table69("sys")
-                            insert_recordr("sys", 1, 0, 1, 0, 1, 1, 1, 0, 1, 0)
+                            insert_record10("sys", 1, 0, 1, 0, 1, 1, 1, 0, 1, 0)
                             strSQL1 = "Select * from sys where sys1 = 1"
                             data_adapter1 = New SqlDataAdapter(strSQL1, CSDD)
                             data_set1 = New DataSet

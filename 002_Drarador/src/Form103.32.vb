@@ -345,7 +345,7 @@ Partial Public Class Form103
             ' The grid, totals and discount mode keep their old values, and Finally still runs.
             If bas653 = "1" Then
                 If bas38.Trim = "" Then
-                    MsgBox("الرجاء تحديد حساب ضريبة القيمة المضافة في المبيعات", vbInformation + vbRight, "تنبيه")
+                    MsgBox("الرجاء تحديد حساب ضريبة القيمة المضافة في المبيعات", vbInformation + vbMsgBoxRight, "تنبيه")
                     Return
                 End If
             End If

@@ -109,7 +109,7 @@ Partial Public Class Form103
                 kk2 = data_set2.Tables(0).Rows.Count - 1
 
             Catch ex As Exception
-                insert_table231_25("libraa21")
+                Form1.insert_table231_25("libraa21")
             End Try
             ' Three separate formats of Now are stored. For 14:05 on a given day they give the
             ' date, "02:05 PM" and "14:05".

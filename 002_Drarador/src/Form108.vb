@@ -745,7 +745,7 @@ Public Class Form108
             ' alone. It also appears when bllance_sms held back every send or an exception ended
             ' the loop.
             If llll = 1 Then
-                MsgBox("تم ارسال رسائل الجوال بنجاح", vbInformation + vbRight, "تنبيه")
+                MsgBox("تم ارسال رسائل الجوال بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
             End If
             llll = 0
             Cursor = Cursors.Default

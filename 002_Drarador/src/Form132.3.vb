@@ -257,7 +257,7 @@ Partial Public Class Form132
 
                     ' This is the seed row of sys, the same one written when the sys table has to
                     ' be recreated below.
-                    insert_recordr("sys", CStr(1), CStr(0), CStr(1), CStr(0), CStr(1), CStr(1), CStr(1), CStr(0), CStr(1), CStr(0))
+                    Form1.insert_record10("sys", CStr(1), CStr(0), CStr(1), CStr(0), CStr(1), CStr(1), CStr(1), CStr(0), CStr(1), CStr(0))
                 Else
                     CSDD = "Data Source=" & server_name & ";Integrated Security=SSPI;Initial Catalog=" & "dsorce" & ";;connect timeout = 50"
                     oCmd_CSDD = New SqlCommand
@@ -284,7 +284,7 @@ Partial Public Class Form132
                     ' table is made again, seeded with the same row a new database gets, and read
                     ' once more.
                     insert_table69("sys")
-                    insert_recordr("sys", CStr(1), CStr(0), CStr(1), CStr(0), CStr(1), CStr(1), CStr(1), CStr(0), CStr(1), CStr(0))
+                    Form1.insert_record10("sys", CStr(1), CStr(0), CStr(1), CStr(0), CStr(1), CStr(1), CStr(1), CStr(0), CStr(1), CStr(0))
                     strSQL1 = "select * from sys where sys1 = 1"
                     data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSDD)
                     data_set1 = New DataSet

@@ -113,7 +113,7 @@ Partial Public Class Form251
                 kk2 = data_set2.Tables(0).Rows.Count - 1
 
             Catch ex As Exception
-                insert_table231_25("libraa21")
+                Form1.insert_table231_25("libraa21")
 
             End Try
 

@@ -116,7 +116,7 @@ Partial Public Class Form263
                 data_adapter2.Fill(data_set2)
                 kk2 = data_set2.Tables(0).Rows.Count - 1
             Catch ex As Exception
-                insert_table231_25("libraa21")
+                Form1.insert_table231_25("libraa21")
             End Try
 
             ' The time is logged twice: once in 12-hour form and once in 24-hour form. For

@@ -181,7 +181,7 @@ Partial Public Class Form35
 
 
             ElseIf kk2 < 0 Then
-                MsgBox("اسم المادة المطلوب غير موجود في هذا الملف الرجاء التحقق من الاسم", vbRight + vbInformation, "تنبيه")
+                MsgBox("اسم المادة المطلوب غير موجود في هذا الملف الرجاء التحقق من الاسم", vbMsgBoxRight + vbInformation, "تنبيه")
                 TextBox1.Select()
                 TextBox1.Focus()
                 Exit Sub

@@ -6,7 +6,7 @@ Module Module1
     ''' Connection strings. Helpers here use CSUD for item, store and user tables, CSED for the SMS
     ''' account tables and Insert_record1_1, and CSMD for DBCC and ALTER DATABASE.
     ''' </summary>
-    Public CSMD, CSDD, CSUD, CSSSD, CSQD, CSUDN, CSWD, CSED, CSLSD, C_CSMD As String
+    Public CSMD, CSDD, CSUD, CSSSD, CSQD, CSUDN, CSWD, CSED, CSLSD, C_CSMD, CSAD As String
     Public user_name, pass_word, upchang, udate, ugs As String
     Public uacounts, uacounta, uacountu, uacountd, uacountp As String
     Public umats, umata, umatu, umatd, umatp As String
@@ -74,6 +74,7 @@ Module Module1
     Public sbashow, bbashow, rbbashow, fibashow, sdnshow, bdnshow, rbdnshow, fidnshow As Integer
     Public spshow, bpshow, rbpshow, fipshow, sushow, bushow, rbushow As Integer
     Public rsushow, rsdshow, rssshow, fiushow, disk_f, dorrorio_server1 As String
+    Public f_disk, f_disk1, f_disk2, f_disk3, f_disk4 As String
     Public sdshow, bdshow, rbdshow, fidshow, ssshow, bsshow, rbsshow, fisshow As Integer
     Public bas33, bas34, bas35, bas36 As String
     Public sunshow, bunshow, rsunshow, snumshow, rbunshow, fiunshow, agent_s As Integer
@@ -535,6 +536,7 @@ Module Module1
     Public kindd2 As String
     Public vld_date As String
     Public vld_date1 As String
+    Public clod_Ddate, clod_Ddate1 As String
     Public lin_i1 As Integer
     Public moubb198 As String
     Public acc_code As String
@@ -559,6 +561,7 @@ Module Module1
     Public miladi_date As String
     Public Hijri_date As String
     Public towak1 As String
+    Public towak, kyky, TxxTT As String
     Public acc_code2 As String
     Public acc_code3 As String
     Public acc_code4 As String
@@ -2196,6 +2199,45 @@ Module Module1
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2571")
         Finally
             oCmd.Connection.Close()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Writes 1, 2, 3 ... into the row headers of dgv. The new-entry row gets no number.
+    ''' </summary>
+    Public Sub AutoNumberDataGridRows(ByVal dgv As DataGridView)
+        Try
+            dgv.RowHeadersWidth = 62
+            Dim rowNumber As Integer = 1
+            For Each row As DataGridViewRow In dgv.Rows
+                If Not row.IsNewRow Then
+                    row.HeaderCell.Value = rowNumber.ToString()
+                    rowNumber += 1
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2137")
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Rows alternate Lavender and Ivory, starting with Lavender at row 0.
+    ''' </summary>
+    Public Sub coloring_rows_DataGridView(ByVal dgv As DataGridView)
+        Dim mh As Integer
+        Try
+            For k As Integer = 0 To dgv.Rows.Count - 1
+                If k = 0 Then
+                    dgv.Rows(0).DefaultCellStyle.BackColor = Color.Lavender
+                    mh = 1
+                ElseIf mh = 1 Then
+                    dgv.Rows(k).DefaultCellStyle.BackColor = Color.Ivory
+                    mh = 0
+                Else
+                    dgv.Rows(k).DefaultCellStyle.BackColor = Color.Lavender
+                    mh = 1
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2135")
         End Try
     End Sub
 End Module

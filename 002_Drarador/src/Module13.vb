@@ -301,6 +301,14 @@ Module Module13
         Return WriteNo
 
     End Function
+
+    ''' <summary>
+    ''' Spells out no in Arabic words with WriteNo, masculine and with no unit names; the caller adds
+    ''' the currency text.
+    ''' </summary>
+    Public Function Get_String_A(ByVal no As String) As String
+        Return Trim(WriteNo(no, 0, "", ""))
+    End Function
     ''' <summary>
     ''' The result goes to ppr; the function itself returns nothing. Example: preci 30, precmax 120
     ''' gives 30*100/120 = 25. A precmax of 0 is treated as 1 to avoid dividing by zero.

@@ -34,5 +34,41 @@ Partial Module Module3
             Next
         End If
     End Sub
+    ''' <summary>
+    ''' Copies the rows read into data_set1 (rows 0 to da1) into name1 with "10" appended. Each
+    ''' column of the new table takes the old row's column of the same name, or "" when the old
+    ''' layout has no such column.
+    ''' </summary>
+    Sub insert_basics03_07_02(name1 As String)
+        Try
+            data_adapter10 = New SqlDataAdapter("select * from " & name1 & "10", CSUD)
+            data_set10 = New DataSet
+            data_adapter10.Fill(data_set10)
+            For ii = 0 To da1
+                data_row1 = data_set1.Tables(0).Rows(ii)
+                Dim vals As New List(Of Object)
+                For Each col As DataColumn In data_set10.Tables(0).Columns
+                    If col.ColumnName <> "serial" Then
+                        If data_set1.Tables(0).Columns.Contains(col.ColumnName) AndAlso Not IsDBNull(data_row1(col.ColumnName)) Then
+                            vals.Add(data_row1(col.ColumnName))
+                        Else
+                            vals.Add("")
+                        End If
+                    End If
+                Next
+                oCmd = New SqlCommand
+                oCmd.Connection = New SqlConnection(CSUD)
+                Dim oCmd2 As SqlCommand = BuildInsertCommand(name1 & "10", oCmd.Connection, vals.ToArray())
+                Try
+                    oCmd.Connection.Open()
+                    oCmd2.ExecuteNonQuery()
+                Finally
+                    oCmd.Connection.Close()
+                End Try
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2499")
+        End Try
+    End Sub
 
 End Module

@@ -291,6 +291,47 @@ Partial Module Module3
             oCmd.Connection.Close()
         End Try
     End Sub
+    ''' <summary>
+    ''' Sets column t3 to t4 in the rows whose column t1 equals t2.
+    ''' </summary>
+    Public Sub update_record16(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+
+        Dim STRING_COMMAND As String = "update " & table_name & " set " & t3 & " = @t4 where " & t1 & " = @t2"
+        Dim oCommand As New SqlCommand(STRING_COMMAND, oCmd.Connection)
+        oCommand.Parameters.AddWithValue("@t4", If(t4, ""))
+        oCommand.Parameters.AddWithValue("@t2", If(t2, ""))
+        Try
+            oCmd.Connection.Open()
+            oCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation, "DorroRio - A3043")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Same as update_record16 with two column/value pairs: t3 = t4 and t5 = t6.
+    ''' </summary>
+    Public Sub update_record46(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+
+        Dim STRING_COMMAND As String = "update " & table_name & " set " & t3 & " = @t4, " & t5 & " = @t6 where " & t1 & " = @t2"
+        Dim oCommand As New SqlCommand(STRING_COMMAND, oCmd.Connection)
+        oCommand.Parameters.AddWithValue("@t4", If(t4, ""))
+        oCommand.Parameters.AddWithValue("@t6", If(t6, ""))
+        oCommand.Parameters.AddWithValue("@t2", If(t2, ""))
+        Try
+            oCmd.Connection.Open()
+            oCommand.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation, "DorroRio - A3043")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
     Public Sub update_record41(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, _
                           ByVal t7 As String, ByVal t8 As String, _
                           ByVal t9 As String, ByVal t10 As String, _

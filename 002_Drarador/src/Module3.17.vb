@@ -101,6 +101,29 @@ Partial Module Module3
         End Try
     End Sub
     ''' <summary>
+    ''' Works like fixe_table20 for any number of names: one statement adds every name in
+    ''' colm_names as a varchar (1200) column, all of them or none.
+    ''' </summary>
+    Public Sub fixe_table22(ByVal table_name As String, ByVal ParamArray colm_names() As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim oCmd2 As New SqlCommand("", oCmd.Connection)
+        oCmd.Connection.Open()
+        Try
+            Dim sSql As String = "ALTER TABLE " & table_name & " ADD "
+            For c As Integer = 0 To colm_names.Length - 1
+                If c > 0 Then sSql &= ","
+                sSql &= colm_names(c) & " varchar (1200)"
+            Next
+            oCmd2.CommandText = sSql
+            oCmd2.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2949")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+    ''' <summary>
     ''' Runs the same statement as fixe_table20. Only the caption code differs, and that tells the
     ''' two call paths apart in an error message.
     ''' </summary>

@@ -96,6 +96,12 @@ Partial Module Module3
         End Try
     End Sub
     ''' <summary>
+    ''' Today's date as yyyy/MM/dd text.
+    ''' </summary>
+    Function GetDateSerial() As String
+        Return Format(Today, "yyyy/MM/dd")
+    End Function
+    ''' <summary>
     ''' Creates a table with twelve bshow columns, all varchar(350) and not null, so every insert
     ''' must supply all twelve. As in the other insert_table methods, serial is an identity starting
     ''' at 1 and stepping by 1. Errors are shown in a message box and not rethrown, so the caller

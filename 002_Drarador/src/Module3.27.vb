@@ -182,6 +182,41 @@ Partial Module Module3
     End Sub
 
     ''' <summary>
+    ''' Creates a picture table of the drarador_ph01 to drarador_ph08 kind: photo, Path_txt and
+    ''' taa01 to taa06.
+    ''' </summary>
+    Public Sub insert_photo_r01(ByVal table_name As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim com As New SqlCommand("", oCmd.Connection)
+        Try
+            oCmd.Connection.Open()
+            com.CommandText = ("create table " & table_name & "(serial int not null Identity (1,1) primary key, photo image , Path_txt varchar (1200), taa01 varchar (1200), taa02 varchar (1200), taa03 varchar (1200), taa04 varchar (1200), taa05 varchar (1200), taa06 varchar (1200))")
+            com.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1005")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Creates the QR picture table drarador_phqr: photo and taa01 to taa03.
+    ''' </summary>
+    Public Sub insert_photo_r04(ByVal table_name As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim com As New SqlCommand("", oCmd.Connection)
+        Try
+            oCmd.Connection.Open()
+            com.CommandText = ("create table " & table_name & "(serial int not null Identity (1,1) primary key, photo image , taa01 varchar (1200), taa02 varchar (1200), taa03 varchar (1200))")
+            com.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1005")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+    ''' <summary>
     ''' Creates five nullable text columns, the same layout as insert_tablecomaka. The two are told
     ''' apart only by their error codes.
     ''' </summary>

@@ -331,14 +331,14 @@ Partial Module Module3
         End Try
     End Sub
     ''' <summary>
-    ''' Passes basics1 and the names bas601 to bas675 (75 names) to fixe_table222 in a single call.
+    ''' Passes basics1 and the names bas601 to bas675 (75 names) to fixe_table22 in a single call.
     ''' tahdith170 walks the same range one name at a time, so the two lists must stay in step.
     ''' </summary>
     Public Sub tahdith169()
         Try
             ' The argument order follows the numbering, bas601 first and bas675 last. Keep that
             ' order when editing the list.
-            fixe_table222("basics1", " bas601", "bas602 ", "bas603", "bas604 ", "bas605 ", "bas606 ", "bas607 ", "bas608", "bas609 ", "bas610", "bas611", "bas612", "bas613 ", "bas614", "bas615", "bas616", "bas617", "bas618", "bas619", "bas620", "bas621", "bas622", "bas623", "bas624", "bas625", "bas626", "bas627", "bas628", "bas629 ", "bas630", "bas631", "bas632", "bas633", "bas634", "bas635", "bas636", "bas637", "bas638", "bas639", "bas640", "bas641", "bas642", "bas643", "bas644", "bas645", "bas646", "bas647", "bas648", "bas649", "bas650", "bas651", "bas652", "bas653", "bas654", "bas655", "bas656", "bas657", "bas658", "bas659", "bas660 ", "bas661", "bas662", "bas663", "bas664", "bas665", "bas666", "bas667", "bas668", "bas669", "bas670", "bas671", "bas672", "bas673", "bas674", "bas675")
+            fixe_table22("basics1", " bas601", "bas602 ", "bas603", "bas604 ", "bas605 ", "bas606 ", "bas607 ", "bas608", "bas609 ", "bas610", "bas611", "bas612", "bas613 ", "bas614", "bas615", "bas616", "bas617", "bas618", "bas619", "bas620", "bas621", "bas622", "bas623", "bas624", "bas625", "bas626", "bas627", "bas628", "bas629 ", "bas630", "bas631", "bas632", "bas633", "bas634", "bas635", "bas636", "bas637", "bas638", "bas639", "bas640", "bas641", "bas642", "bas643", "bas644", "bas645", "bas646", "bas647", "bas648", "bas649", "bas650", "bas651", "bas652", "bas653", "bas654", "bas655", "bas656", "bas657", "bas658", "bas659", "bas660 ", "bas661", "bas662", "bas663", "bas664", "bas665", "bas666", "bas667", "bas668", "bas669", "bas670", "bas671", "bas672", "bas673", "bas674", "bas675")
         Catch ex As Exception
             ' A failure inside the single call ends the routine here. No other step in this
             ' routine runs afterwards.
@@ -507,7 +507,7 @@ Partial Module Module3
             update_record15("basics1", "bas675", "")
         Catch ex As Exception
             ' This caption code differs from tahdith169's, so a failure in the per-column pass can
-            ' be told apart from one in the single fixe_table222 call.
+            ' be told apart from one in the single fixe_table22 call.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4729")
         End Try
     End Sub

@@ -207,7 +207,7 @@ Partial Module Module3
         update_record15("basics", "bas191", "1")
     End Sub
     Public Sub tahdith188()
-        insert_table170("bill2e")
+        Form1.insert_table170("bill2e")
     End Sub
     Public Sub tahdith189()
         update_record15("basics1", "bas618", "0")

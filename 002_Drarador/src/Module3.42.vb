@@ -12,12 +12,12 @@ Imports Microsoft.Reporting.WinForms
 
 Partial Module Module3
     ''' <summary>
-    ''' Both calls share one Try with an empty Catch. If insert_photo_r03 fails, the bas349 write is
+    ''' Both calls share one Try with an empty Catch. If insert_photo_r04 fails, the bas349 write is
     ''' skipped and nothing is reported.
     ''' </summary>
     Public Sub tahdith199()
         Try
-            insert_photo_r03("drarador_phqr")
+            insert_photo_r04("drarador_phqr")
             update_record15("basics1", "bas349", "عرض سعر")
         Catch ex As Exception
 

@@ -144,7 +144,7 @@ Partial Module Module3
                 rename_table(name1 & "10", name1)
             ElseIf b34 <= "05" And b12 <= "06" Then
                 insert_table18(name1 & "10")
-                insert_basics06_05_02_2(name1, t_ver)
+                insert_basics06_05_02(name1, t_ver)
                 delet_table(name1)
                 rename_table(name1 & "10", name1)
             End If
@@ -171,19 +171,19 @@ Partial Module Module3
 
         If b56 < "02" Then
             insert_table8(name1 & "10")
-            insert_basics20_08_02(name1)
+            insert_basics03_07_02(name1)
 
             delet_table(name1)
             rename_table(name1 & "10", name1)
         ElseIf b56 = "02" And b34 < "08" Then
             insert_table8(name1 & "10")
-            insert_basics20_08_02(name1)
+            insert_basics03_07_02(name1)
 
             delet_table(name1)
             rename_table(name1 & "10", name1)
         ElseIf b56 = "02" And b34 = "08" And b12 <= "20" Then
             insert_table8(name1 & "10")
-            insert_basics20_08_02(name1)
+            insert_basics03_07_02(name1)
             delet_table(name1)
             rename_table(name1 & "10", name1)
         End If
