@@ -456,4 +456,410 @@ Partial Public Class Form101
         Label59.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
         Label60.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
     End Sub
+
+    ''' <summary>
+    ''' Opens a new journal voucher on bond4 (the next number, an empty grid, the default box), as
+    ''' Form9 does.
+    ''' </summary>
+    Private Sub Label26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label26.Click
+        Try
+            If round_data = 2 Then
+            Else
+                Dim selection_clause As String
+                Dim strSQL As String
+
+                first = 0
+                Label20.Enabled = False
+                Label25.Enabled = False
+                Label24.Enabled = False
+                Label48.Enabled = False
+                MenuItem2.Enabled = False
+                MenuItem3.Enabled = False
+                MenuItem4.Enabled = False
+                MenuItem5.Enabled = False
+                MenuItem7.Enabled = False
+                MenuItem8.Enabled = False
+                DateTimePicker1.Value = Module1.new_date
+                get_number("bond4")
+                lin = -1
+                TextBox1.Text = new_number + 1
+                Label16.Enabled = False
+                Label15.Enabled = True
+                Label14.Enabled = False
+                Label13.Enabled = True
+                InitializeForm(" ", CSUD, "from bond4", "where bond4.bnumber = '" &
+                             modify_num(new_number + 1) & "'", "", "")
+
+                selection_clause = ""
+
+                For Each field_info As FieldInfo In m_FieldInfos
+                    selection_clause &= "," & field_info.DbName
+
+                    If field_info.DbName <> field_info.DisplayName Then
+                        selection_clause &= "as [" & field_info.DisplayName & "]"
+                    End If
+                Next
+
+                selection_clause = "select " & selection_clause.Substring(1)
+
+
+                strSQL = selection_clause & " " & _
+                                m_FromClause & " " & _
+                                m_JoinClause & " " & _
+                                m_GroupBy & " " & _
+                                m_OrderBy
+
+                Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(m_ConnectString)
+
+                cn.Open()
+
+
+                data_adapter = New SqlClient.SqlDataAdapter(strSQL, m_ConnectString)    'Fill the dataadapter.
+
+
+                data_set = New DataSet  'Fill the dataset 
+
+                data_adapter.Fill(data_set)
+
+
+                DisplayResults()    'display results 
+
+                DataGrid1.DataSource = data_set.Tables(0)
+
+                DateTimePicker1.Value = Now
+
+                TextBox2.Text = ""
+                TextBox3.Text = dai_box
+
+                Dim data_set2 As New DataSet
+                Dim data_adapter2 As SqlDataAdapter
+                Dim table_name As String
+
+                name1 = modify_table(dai_box)
+                name1 = modify_table(name1)
+                name1 = modify_table(name1)
+                table_name = "select * from " & name1 'dai_box
+
+                Dim cn1 As SqlClient.SqlConnection = New SqlClient.SqlConnection(CSUD)
+                cn1.Open()
+                data_adapter2 = New SqlDataAdapter(table_name, CSUD)
+                data_set2 = New DataSet
+                data_adapter2.Fill(data_set2)
+                Dim p As Integer
+                p = data_set2.Tables(0).Rows.Count - 1
+                bd = 0
+                bc = 0
+                balance = 0
+                For i = 0 To p
+                    data_row = data_set2.Tables(0).Rows(i)
+
+                    bd = bd + Val(data_row("debt"))
+                    bc = bc + Val(data_row("credit"))
+
+                Next i
+                balance = 0
+                balance = bd - bc
+                Label17.Text = "00.00"
+                Label18.Text = "00.00"
+
+                If balance > 0 Then
+                    Label18.Text = Format(balance, count)
+                Else
+                    Label17.Text = Format(Math.Abs(balance), count)
+                End If
+
+                k = Val(TextBox1.Text)
+                InitializeForm(" ", CSUD, "from bond4", "where bond4.bkind = 'يومية '  and bond4.bnumber = " &
+                             k, "", "")
+                selection_clause = ""
+                Dim data_set1 As New DataSet
+                For Each field_info As FieldInfo In m_FieldInfos
+                    selection_clause &= "," & field_info.DbName
+                    If field_info.DbName <> field_info.DisplayName Then
+                        selection_clause &= "as [" & field_info.DisplayName & "]"
+                    End If
+                Next
+
+                selection_clause = "select " & selection_clause.Substring(1)
+                strSQL = selection_clause & " " & _
+                             m_FromClause & " " & _
+                             m_JoinClause & " " & _
+                             m_GroupBy & " " & _
+                             m_OrderBy
+                Dim cn2 As SqlClient.SqlConnection = New SqlClient.SqlConnection(m_ConnectString)
+                cn2.Open()
+                Dim data_adapter1 As SqlDataAdapter = New SqlDataAdapter(strSQL, m_ConnectString)
+                data_adapter1.Fill(data_set1)
+                DisplayResults()
+                DataGrid1.DataSource = data_set1.Tables(0)
+                Dim data_table1 As DataTable
+                data_table1 = data_set1.Tables(0)
+                DateTimePicker1.DataBindings.Clear()
+
+
+                f = DataGrid1.VisibleRowCount
+                c = 0
+                d = 0
+                Label9.Text = "00.00"
+                Label10.Text = "00.00"
+                Label11.Text = "00.00"
+                Label12.Text = "00.00"
+                Label78.Text = user_name
+
+                DomainUpDown1.Text = "1"
+
+                If udailya = 0 Or demo = 1 Then
+                    Label20.Enabled = False
+                    MenuItem7.Enabled = False
+                End If
+                If udailyd = 0 Then
+                    Label24.Enabled = False
+                    MenuItem2.Enabled = False
+
+                End If
+
+                If udailyu = 0 Then
+                    Label25.Enabled = False
+                    MenuItem4.Enabled = False
+                End If
+
+                If udailyp = 0 Then
+                    Label48.Enabled = False
+                    MenuItem8.Enabled = False
+                End If
+
+                query69 = "select top 1 * from history order by bar DESC"
+                data_adapter69 = New SqlDataAdapter(query69, CSUD)
+                data_set69 = New DataSet
+                data_adapter69.Fill(data_set69)
+                kk69 = data_set69.Tables(0).Rows.Count - 1
+                If kk69 >= 0 Then
+                    data_row69 = data_set69.Tables(0).Rows(kk69)
+                    orderz = data_row69("bar")
+                    orderz = orderz + 1
+                Else
+                    orderz = 1
+                End If
+
+                TextBox8.Text = orderz
+
+                strSQL20 = "select * from mklfa" & " order by mklfa2 asc"
+                data_adapter20 = New SqlDataAdapter(strSQL20, CSUD)
+                data_set20 = New DataSet
+                data_adapter20.Fill(data_set20)
+                kk20 = data_set20.Tables(0).Rows.Count - 1
+                ComboBox19.Items.Clear()
+                For i = 0 To kk20
+                    data_row20 = data_set20.Tables(0).Rows(i)
+                    If i = 0 Then
+                        ComboBox19.Items.Add("")
+                    End If
+                    ComboBox19.Items.Add(data_row20("mklfa2"))
+                Next
+
+                DataGrid1.Select()
+                DataGrid1.Focus()
+                DataGrid1.CurrentCell = New DataGridCell(0, 0)
+            End If
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2017")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Delete confirmed in GroupBox1 (Button18): as in Form9, the voucher leaves bond4, the
+    ''' ledgers and daily, and the previous number is loaded.
+    ''' </summary>
+    Private Sub Label36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label36.Click
+        Label1_MouseMove(sender, Nothing)
+        f = DataGrid1.VisibleRowCount
+        GroupBox1.Visible = False
+        ProgressBar1.Visible = True
+        ProgressBar1.Value = 20
+        ProgressBar1.Value = 50
+        For i = 0 To lin
+            name1 = modify_table(DataGrid1.Item(i, 2).ToString)
+            name1 = modify_table(name1)
+            name1 = modify_table(name1)
+
+            name2 = modify_table(old_name)
+            name2 = modify_table(name2)
+            name2 = modify_table(name2)
+
+            delet_record(name2, "bnumber", old_number, "يومية")
+            delet_record(name1, "bnumber", old_number, "يومية")
+            delet_record("bond4", "bnumber", modify_num(old_number), "يومية")
+        Next
+        delet_record1("daily", "bkind", "يومية " & old_number)
+
+        TextBox1.Text = Val(old_number) - 1
+        If TextBox1.Text = 0 Then
+            TextBox1.Text = 1
+        End If
+        TextBox1_Leave(sender, e)
+        get_number("bond4")
+        ProgressBar1.Value = 90
+        ProgressBar1.Visible = False
+
+        Label35_Click(sender, e)
+
+        If udailya = 0 Or demo = 1 Then
+            Label20.Enabled = False
+            MenuItem7.Enabled = False
+        End If
+        If udailyd = 0 Then
+            Label24.Enabled = False
+            MenuItem2.Enabled = False
+        End If
+
+        If udailyu = 0 Then
+            Label25.Enabled = False
+            MenuItem4.Enabled = False
+        End If
+
+        If udailyp = 0 Then
+            Label48.Enabled = False
+            MenuItem8.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub Label35_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label35.Click
+        Label1_MouseMove(sender, Nothing)
+        GroupBox1.Visible = False
+        Label37.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Search panel GroupBox3 (frame Label29): Label47 takes the chosen account, Label46 opens the
+    ''' new-account panel GroupBox2.
+    ''' </summary>
+    Private Sub Label47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label47.Click
+        Label29_MouseMove(sender, Nothing)
+        ListBox1_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub Label46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label46.Click
+        Label29_MouseMove(sender, Nothing)
+        Label20.Enabled = False
+        MenuItem3.Enabled = True
+        MenuItem7.Enabled = False
+        GroupBox3.Visible = False
+        GroupBox2.Visible = True
+        TextBox6.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' OK of the new-account panel GroupBox2: asks in GroupBox8, whose Label60 adds the account.
+    ''' </summary>
+    Private Sub Label38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label38.Click
+        Label28_MouseMove(sender, Nothing)
+        GroupBox8.Visible = True
+        GroupBox8.BringToFront()
+        Button3.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the new-account panel GroupBox2 and empties its fields, as in Form9.
+    ''' </summary>
+    Private Sub Label39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label39.Click
+        Label28_MouseMove(sender, Nothing)
+        TextBox6.Text = ""
+        TextBox4.Text = ""
+        TextBox5.Text = ""
+        Label20.Enabled = True
+        MenuItem7.Enabled = True
+        MenuItem3.Enabled = False
+        GroupBox2.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Adds the account of the new-account panel GroupBox2 (number TextBox6, name TextBox4, parent
+    ''' TextBox5) to treetable with its own ledger table. namenum stops on a used number or name
+    ''' (GroupBox5); sfraction gives the code and level under the parent and the fields the account
+    ''' takes from it.
+    ''' </summary>
+    Private Sub Label60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label60.Click
+        Label62_MouseMove(sender, Nothing)
+        GroupBox8.Visible = False
+        Try
+            nu = 0
+            na = 0
+            namenum(TextBox6.Text.Trim, TextBox4.Text.Trim)
+            If nu = 1 Or na = 1 Then
+                Exit Sub
+            End If
+            sfraction(TextBox5.Text.Trim, TextBox6.Text.Trim)
+            date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            Dim new_acom As String = TextBox4.Text.Trim & "  -" & TextBox6.Text.Trim
+            name1 = Modify_table(new_acom)
+            name1 = Modify_table(name1)
+            name1 = Modify_table(name1)
+            insert_table(name1)
+            insert_record8("treetable", TextBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, en, new_acom, des, level1, date1, 0, fi, em1, em2, em2, ph1, ph2, ph3, ph4, ph5, ph6, ph7, ph8, ph9, depo, fkin, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Label39_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1724")
+        End Try
+    End Sub
+
+    Private Sub TextBox5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Leave
+        Dim dc As New DataSet, zzz As String, str0, str As String
+        zzz = TextBox5.Text
+        ListBox3.Items.Clear()
+        str = "select * from treetable where acom like @acom AND cchek <> 1 order by aname asc"
+        Try
+            Dim ds1 As New SqlDataAdapter(str, CSUD)
+            ' The text is wrapped in % for a contains match. Any % or _ the user types also acts
+            ' as a LIKE wildcard, and empty text matches every non-null name.
+            ds1.SelectCommand.Parameters.AddWithValue("@acom", "%" & zzz & "%")
+            ds1.TableMappings.Add("Table", "treetable")
+            ds1.Fill(dc)
+            Dim ddd As DataTable = dc.Tables("treetable")
+            Dim dw As New DataView(ddd)
+            ListBox3.Visible = True
+            Dim dr As Integer = dc.Tables("treetable").Rows.Count - 1
+            If dr < 0 Then
+                ListBox3.Items.Clear()
+                str0 = "select * from treetable where cchek <> 1  order by aname asc"
+                Dim ds As New SqlDataAdapter(str0, CSUD)
+                ds.TableMappings.Add("Table", "treetable")
+                dc = New DataSet
+                ds.Fill(dc)
+                Dim dar As DataTable = dc.Tables("treetable")
+                Dim dar1 As New DataView(dar)
+                ListBox3.Visible = True
+                dr = dc.Tables("treetable").Rows.Count - 1
+                For i = 0 To dr
+
+                    data_row = dc.Tables("treetable").Rows(i)
+                    ListBox3.Items.Add(data_row.Item("acom"))
+
+                Next i
+                ListBox3.Focus()
+                Exit Sub
+            Else
+                For i = 0 To dr
+                    data_row = dc.Tables("treetable").Rows(i)
+                    ListBox3.Items.Add(data_row.Item("acom"))
+                Next i
+                ListBox3.Focus()
+            End If
+        Catch exc As Exception
+            MessageBox.Show(exc.Message)
+            Exit Sub
+        End Try
+
+    End Sub
+
+    Private Sub acount_exist(ByVal acouname As String)
+        Dim data_set As New DataSet
+        Dim data_adapter As SqlDataAdapter = New SqlDataAdapter("select * from treetable where acom = @acom", CSUD)
+        data_adapter.SelectCommand.Parameters.AddWithValue("@acom", If(acouname, ""))
+        data_adapter.Fill(data_set)
+        If (data_set.Tables(0).Rows.Count - 1) < 0 Then
+            acoex = 1
+        End If
+    End Sub
 End Class

@@ -1227,7 +1227,9 @@ Public Class Form11
         End Try
     End Sub
 
-    Private Sub Label39_Click(sender As Object, e As EventArgs)
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+
+    Private Sub Label39_Click(sender As Object, e As EventArgs) Handles Label39.Click
         Dim xx As New Form190
         xx.Show()
     End Sub

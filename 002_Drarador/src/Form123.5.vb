@@ -127,7 +127,7 @@ Partial Public Class Form123
             ' employee save.
             If TabPage2.Focus = True Then
                 Try
-                    save_grop()
+                    sav_g()
                 Catch ex As Exception
                     ' Each save path has its own error code, A1651 for groups and A1655 for
                     ' employees. A1650 is left for failures in the checks before them.

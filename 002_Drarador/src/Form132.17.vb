@@ -66,4 +66,46 @@ Partial Public Class Form132
     End Sub
 
 
+
+    ''' <summary>
+    ''' OK of the log-in box GroupBox16: checks the user name and password (TextBox1, TextBox2)
+    ''' against user_gaid of the company chosen in ComboBox4, as ButtonX5 does, and records the
+    ''' log-in in data_base through update_record5. Without a company the list gets the focus, as
+    ''' in Form1's Button17.
+    ''' </summary>
+    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
+        Try
+            If ComboBox4.Text.Trim = "" Then
+                ComboBox4.Select()
+                ComboBox4.Focus()
+                Exit Sub
+            End If
+            Me.Cursor = Cursors.WaitCursor
+            data_base_name = ComboBox4.Text.Trim
+            CSUD = BuildUserConnectionString(data_base_name)
+            strSQL = "select * from user_gaid where uname = @uname"
+            data_adapter = New SqlDataAdapter(strSQL, CSUD)
+            data_adapter.SelectCommand.Parameters.AddWithValue("@uname", TextBox1.Text.Trim)
+            data_set = New DataSet
+            data_adapter.Fill(data_set)
+            Dim kk As Integer = data_set.Tables(0).Rows.Count - 1
+            If kk >= 0 Then
+                data_row = data_set.Tables(0).Rows(kk)
+                If TextBox1.Text.Trim = data_row.Item("uname").ToString.Trim And TextBox2.Text.Trim = data_row.Item("upass").ToString.Trim Then
+                    user_name = TextBox1.Text.Trim
+                    pass_word = TextBox2.Text.Trim
+                    update_record5("data_base", user_name, GroupBox16.Text, pass_word, Format(Now, "yyyy/MM/dd"), Format(Now, "HH:mm"), data_base_name)
+                    Button16_Click(sender, e)
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
+                End If
+            End If
+            Me.Cursor = Cursors.Default
+            MsgBox("الرجاء التأكد من اسم المستخدم أو كلمة السر", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            TextBox1.Focus()
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3089")
+        End Try
+    End Sub
 End Class

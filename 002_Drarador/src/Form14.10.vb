@@ -429,4 +429,225 @@ Partial Public Class Form14
     End Sub
 
 
+
+    ''' <summary>
+    ''' Opens a new balance voucher: the next number from bond6, an empty grid, the default box
+    ''' and its balance, as Form9 does for bond4.
+    ''' </summary>
+    Private Sub Label26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label26.Click
+        Try
+            If round_data = 2 Then
+                Exit Sub
+            End If
+            first = 0
+            Label20.Enabled = False
+            Label25.Enabled = False
+            Label24.Enabled = False
+            Label40.Enabled = False
+            MenuItem2.Enabled = False
+            MenuItem3.Enabled = False
+            MenuItem4.Enabled = False
+            MenuItem5.Enabled = False
+            MenuItem7.Enabled = False
+            MenuItem8.Enabled = False
+            DateTimePicker1.Value = new_date
+            get_number("bond6")
+            lin = -1
+            TextBox1.Text = new_number + 1
+            Label16.Enabled = False
+            Label15.Enabled = True
+            Label14.Enabled = False
+            Label13.Enabled = True
+            k = Val(TextBox1.Text)
+            InitializeForm(" ", CSUD, "from bond6", "where bond6.bkind = 'ميزانية '  and bond6.bnumber = '" & Modify_num(k) & "'", "", "")
+            Dim select_clause As String = ""
+            For Each field_info As FieldInfo In m_FieldInfos
+                select_clause = select_clause & "," & field_info.DbName
+                If field_info.DbName <> field_info.DisplayName Then
+                    select_clause = select_clause & "as [" & field_info.DisplayName & "]"
+                End If
+            Next
+            select_clause = "select " & select_clause.Substring(1)
+            Dim sql As String = select_clause & " " & m_FromClause & " " & m_JoinClause & " " & m_GroupBy & " " & m_OrderBy
+            data_adapter = New SqlDataAdapter(sql, m_ConnectString)
+            data_set = New DataSet
+            data_adapter.Fill(data_set)
+            DisplayResults()
+            DataGrid1.DataSource = data_set.Tables(0)
+            DateTimePicker1.DataBindings.Clear()
+            DateTimePicker1.Value = Now
+            TextBox2.Text = ""
+            ComboBox19.Text = ""
+            TextBox3.Text = bal_box
+            new_balance(bal_box)
+            f = DataGrid1.VisibleRowCount
+            c = 0
+            d = 0
+            Label9.Text = "00.00"
+            Label10.Text = "00.00"
+            Label11.Text = "00.00"
+            Label12.Text = "00.00"
+            Label78.Text = user_name
+            DomainUpDown1.Text = "1"
+            If ubala = 0 Or demo = 1 Then
+                Label20.Enabled = False
+                MenuItem7.Enabled = False
+            End If
+            If ubald = 0 Then
+                Label24.Enabled = False
+                MenuItem2.Enabled = False
+            End If
+            If ubalu = 0 Then
+                Label25.Enabled = False
+                MenuItem4.Enabled = False
+            End If
+            If ubalp = 0 Then
+                Label40.Enabled = False
+                MenuItem8.Enabled = False
+            End If
+            If Val(TextBox1.Text) <= 1 Then
+                Label15.Enabled = False
+                Label13.Enabled = False
+            End If
+            DataGrid1.Select()
+            DataGrid1.Focus()
+            DataGrid1.CurrentCell = New DataGridCell(0, 0)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2017")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Delete confirmed in GroupBox1: the voucher's rows leave bond6, the line and box ledgers and
+    ''' daily; the previous voucher is then shown.
+    ''' </summary>
+    Private Sub Label29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label29.Click
+        Try
+            Label1_MouseMove(sender, Nothing)
+            GroupBox1.Visible = False
+            ProgressBar1.Visible = True
+            ProgressBar1.Value = 20
+            For i = 0 To lin
+                name1 = Modify_table(DataGrid1.Item(i, 2).ToString)
+                name1 = Modify_table(name1)
+                name1 = Modify_table(name1)
+                delet_record(name1, "bnumber", old_number, "ميزانية")
+            Next
+            ProgressBar1.Value = 60
+            delet_record("bond6", "bnumber", Modify_num(old_number), "ميزانية")
+            name2 = Modify_table(old_name)
+            name2 = Modify_table(name2)
+            name2 = Modify_table(name2)
+            delet_record(name2, "bnumber", old_number, "ميزانية")
+            delet_record1("daily", "bkind", "ميزانية " & old_number)
+            TextBox1.Text = Val(old_number) - 1
+            If TextBox1.Text = 0 Then
+                TextBox1.Text = 1
+            End If
+            get_number("bond6")
+            ProgressBar1.Value = 90
+            TextBox1_Leave(sender, e)
+            Label30_Click(sender, e)
+            If ubala = 0 Or demo = 1 Then
+                Label20.Enabled = False
+                MenuItem7.Enabled = False
+            End If
+            If ubald = 0 Then
+                Label24.Enabled = False
+                MenuItem2.Enabled = False
+            End If
+            If ubalu = 0 Then
+                Label25.Enabled = False
+                MenuItem4.Enabled = False
+            End If
+            If ubalp = 0 Then
+                Label40.Enabled = False
+                MenuItem8.Enabled = False
+            End If
+            ProgressBar1.Value = 0
+            ProgressBar1.Visible = False
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2341")
+        End Try
+    End Sub
+
+    Private Sub Label30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label30.Click
+        Label1_MouseMove(sender, Nothing)
+        GroupBox1.Visible = False
+        Label28.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' OK of the new-account panel GroupBox2: asks in GroupBox8, whose Label60 adds the account.
+    ''' </summary>
+    Private Sub Label35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label35.Click
+        Label33_MouseMove(sender, Nothing)
+        GroupBox8.Visible = True
+        GroupBox8.BringToFront()
+        Button3.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the new-account panel GroupBox2 and empties its fields.
+    ''' </summary>
+    Private Sub Label36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label36.Click
+        Label33_MouseMove(sender, Nothing)
+        TextBox6.Text = ""
+        TextBox4.Text = ""
+        TextBox5.Text = ""
+        Label20.Enabled = True
+        MenuItem7.Enabled = True
+        MenuItem3.Enabled = False
+        GroupBox2.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Adds the account of GroupBox2 (number TextBox6, name TextBox4, parent TextBox5) to treetable
+    ''' with its own ledger table. namenum stops on a used number or name (GroupBox5); sfraction
+    ''' gives the code and level under the parent and the fields the account takes from it.
+    ''' </summary>
+    Private Sub Label60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label60.Click
+        Label62_MouseMove(sender, Nothing)
+        GroupBox8.Visible = False
+        Try
+            nu = 0
+            na = 0
+            namenum(TextBox6.Text.Trim, TextBox4.Text.Trim)
+            If nu = 1 Or na = 1 Then
+                Exit Sub
+            End If
+            sfraction(TextBox5.Text.Trim, TextBox6.Text.Trim)
+            date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            Dim new_acom As String = TextBox4.Text.Trim & "  -" & TextBox6.Text.Trim
+            name1 = Modify_table(new_acom)
+            name1 = Modify_table(name1)
+            name1 = Modify_table(name1)
+            insert_table(name1)
+            insert_record8("treetable", TextBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, en, new_acom, des, level1, date1, 0, fi, em1, em2, em2, ph1, ph2, ph3, ph4, ph5, ph6, ph7, ph8, ph9, depo, fkin, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Label36_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1724")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Seeds the first grid row with zero amounts when the grid gets focus, as in Form3.
+    ''' </summary>
+    Private Sub DataGrid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Enter
+        Dim myRow As Integer = DataGrid1.CurrentCell.RowNumber
+        If myRow = 0 And DataGrid1.Item(myRow, 0).ToString = "" Then
+            DataGrid1.Item(myRow, 0) = 0
+            DataGrid1.Item(myRow, 1) = 0
+        End If
+    End Sub
+
+    Private Sub acount_exist(ByVal acouname As String)
+        Dim data_set As New DataSet
+        Dim data_adapter As SqlDataAdapter = New SqlDataAdapter("select * from treetable where acom = @acom", CSUD)
+        data_adapter.SelectCommand.Parameters.AddWithValue("@acom", If(acouname, ""))
+        data_adapter.Fill(data_set)
+        If (data_set.Tables(0).Rows.Count - 1) < 0 Then
+            acoex = 1
+        End If
+    End Sub
 End Class

@@ -222,4 +222,17 @@ Partial Public Class Form17
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Label4 (close) is underlined under the mouse; Label6 around it puts Label4 and Label5 back to
+    ''' plain bold, as Label30 and Label31 do.
+    ''' </summary>
+    Private Sub Label4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label4.MouseMove
+        Label4.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label6.MouseMove
+        Label4.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        Label5.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+    End Sub
 End Class

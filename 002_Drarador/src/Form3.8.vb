@@ -309,7 +309,7 @@ Partial Public Class Form3
         GroupBox4.Visible = False
     End Sub
 
-    Private Sub TextBox6_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox6_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox6.Enter
 
     End Sub
 
@@ -466,4 +466,128 @@ Partial Public Class Form3
     End Sub
 
 
+
+    ''' <summary>
+    ''' Cancel of the delete box GroupBox1 (frame Label22), as in Form14.
+    ''' </summary>
+    Private Sub Label30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label30.Click
+        Label22_MouseMove(sender, Nothing)
+        GroupBox1.Visible = False
+        Label28.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' After a delete the voucher with the given number is loaded, as TextBox1_Leave loads it.
+    ''' </summary>
+    Private Sub after_del(ByVal num1 As String)
+        TextBox1.Text = num1
+        TextBox1_Leave(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Search panel GroupBox3 (frame Label19): Label42 takes the chosen account, Label43 closes the
+    ''' panel and clears the line, Label41 opens the new-account panel GroupBox2 (as in Form14).
+    ''' </summary>
+    Private Sub Label42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label42.Click
+        Label19_MouseMove(sender, Nothing)
+        ListBox1_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub Label43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label43.Click
+        Label19_MouseMove(sender, Nothing)
+        TextBox10.Text = ""
+        ListBox1.Items.Clear()
+        GroupBox3.Visible = False
+        DataGrid1.Enabled = True
+        DataGrid1.Focus()
+        Dim i As Integer = DataGrid1.CurrentCell.RowNumber
+        DataGrid1.Item(i, 0) = 0
+        DataGrid1.Item(i, 1) = 0
+        DataGrid1.Item(i, 2) = ""
+        DataGrid1.CurrentCell = New DataGridCell(i, 0)
+    End Sub
+
+    Private Sub Label41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label41.Click
+        Label19_MouseMove(sender, Nothing)
+        Label20.Enabled = False
+        MenuItem3.Enabled = True
+        MenuItem7.Enabled = False
+        GroupBox3.Visible = False
+        GroupBox2.Visible = True
+        TextBox6.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' OK of the new-account panel GroupBox2 (frame Label18): asks in GroupBox8, whose Label56 adds
+    ''' the account; Label36 closes the panel and empties it.
+    ''' </summary>
+    Private Sub Label35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label35.Click
+        Label18_MouseMove(sender, Nothing)
+        GroupBox8.Visible = True
+        GroupBox8.BringToFront()
+        Button4.Select()
+    End Sub
+
+    Private Sub Label36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label36.Click
+        Label18_MouseMove(sender, Nothing)
+        TextBox6.Text = ""
+        TextBox4.Text = ""
+        TextBox5.Text = ""
+        Label20.Enabled = True
+        MenuItem7.Enabled = True
+        MenuItem3.Enabled = False
+        GroupBox2.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Adds the account of the new-account panel GroupBox2 (number TextBox6, name TextBox4, parent
+    ''' TextBox5) to treetable with its own ledger table. namenum stops on a used number or name
+    ''' (GroupBox5); sfraction gives the code and level under the parent and the fields the account
+    ''' takes from it.
+    ''' </summary>
+    Private Sub Label56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label56.Click
+        Label57_MouseMove(sender, Nothing)
+        GroupBox8.Visible = False
+        Try
+            nu = 0
+            na = 0
+            namenum(TextBox6.Text.Trim, TextBox4.Text.Trim)
+            If nu = 1 Or na = 1 Then
+                Exit Sub
+            End If
+            sfraction(TextBox5.Text.Trim, TextBox6.Text.Trim)
+            date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            Dim new_acom As String = TextBox4.Text.Trim & "  -" & TextBox6.Text.Trim
+            Dim new_table As String = Modify_table(new_acom)
+            new_table = Modify_table(new_table)
+            new_table = Modify_table(new_table)
+            insert_table(new_table)
+            insert_record8("treetable", TextBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, en, new_acom, des, level1, date1, 0, fi, em1, em2, em2, ph1, ph2, ph3, ph4, ph5, ph6, ph7, ph8, ph9, depo, fkin, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Label36_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1724")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the accounts whose name holds the text of TextBox5 (the new account's parent) in
+    ''' ListBox2 (PictureBox2 runs it too), as Form14 does with ListBox3.
+    ''' </summary>
+    Private Sub TextBox5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Leave
+        Dim dc As New DataSet
+        ListBox2.Items.Clear()
+        Try
+            Dim ds1 As New SqlClient.SqlDataAdapter("select * from treetable where acom like @acom AND cchek <> 1 order by aname asc", CSUD)
+            ds1.SelectCommand.Parameters.AddWithValue("@acom", "%" & TextBox5.Text & "%")
+            ds1.Fill(dc)
+            For i = 0 To dc.Tables(0).Rows.Count - 1
+                ListBox2.Items.Add(dc.Tables(0).Rows(i).Item("acom"))
+            Next i
+            ListBox2.Visible = True
+            ListBox2.BringToFront()
+            ListBox2.Focus()
+        Catch exc As Exception
+            MessageBox.Show(exc.Message)
+        End Try
+    End Sub
 End Class

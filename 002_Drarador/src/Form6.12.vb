@@ -625,4 +625,438 @@ Partial Public Class Form6
 
     End Sub
 
+
+    ''' <summary>
+    ''' Lists every account (cchek &lt;&gt; 2) under the cash-account box TextBox3, as Form14's Label44.
+    ''' </summary>
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
+        Dim dct As New DataSet
+        ListBox2.Items.Clear()
+        Try
+            Dim ds1 As New SqlDataAdapter("select * from treetable where cchek <> 2 order by aname asc", CSUD)
+            ds1.TableMappings.Add("Table", "treetable")
+            ds1.Fill(dct)
+            For i = 0 To dct.Tables("treetable").Rows.Count - 1
+                data_row = dct.Tables("treetable").Rows(i)
+                ListBox2.Items.Add(data_row.Item("acom"))
+            Next i
+            ListBox2.Visible = True
+            ListBox2.BringToFront()
+            ListBox2.Focus()
+        Catch exc As Exception
+            MessageBox.Show(exc.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Label21 adds the voucher like Label20 (Label36 enables it again with ToolStripMenuItem01).
+    ''' </summary>
+    Private Sub Label21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label21.Click
+        Label20_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Prints the voucher: the same preview as ToolStripMenuItem2 (ToolStripMenuItem05 calls this).
+    ''' </summary>
+    Private Sub Label37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label37.Click
+        ToolStripMenuItem2_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Search panel GroupBox3 (frame Label39): Label42 takes the chosen account, Label43 closes the
+    ''' panel and clears the line, Label41 opens the new-account panel GroupBox2.
+    ''' </summary>
+    Private Sub Label42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label42.Click
+        Label39_MouseMove(sender, Nothing)
+        ListBox1_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub Label43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label43.Click
+        Label39_MouseMove(sender, Nothing)
+        TextBox10.Text = ""
+        ListBox1.Items.Clear()
+        GroupBox3.Visible = False
+        DataGrid1.Enabled = True
+        DataGrid1.Focus()
+        Dim row As Integer = DataGrid1.CurrentCell.RowNumber
+        DataGrid1.Item(row, 0) = 0
+        DataGrid1.Item(row, 1) = ""
+        DataGrid1.CurrentCell = New DataGridCell(row, 0)
+    End Sub
+
+    Private Sub Label41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label41.Click
+        Label39_MouseMove(sender, Nothing)
+        Label21.Enabled = False
+        ToolStripMenuItem01.Enabled = False
+        GroupBox3.Visible = False
+        GroupBox2.Visible = True
+        TextBox6.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' OK of the new-account panel GroupBox2: asks in GroupBox8, whose Label60 adds the account.
+    ''' </summary>
+    Private Sub Label35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label35.Click
+        Label38_MouseMove(sender, Nothing)
+        GroupBox8.Visible = True
+        GroupBox8.BringToFront()
+        Button3.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Adds the account of the new-account panel GroupBox2 (number TextBox6, name TextBox4, parent
+    ''' TextBox5) to treetable with its own ledger table. namenum stops on a used number or name
+    ''' (GroupBox5); sfraction gives the code and level under the parent and the fields the account
+    ''' takes from it.
+    ''' </summary>
+    Private Sub Label60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label60.Click
+        Label62_MouseMove(sender, Nothing)
+        GroupBox8.Visible = False
+        Try
+            nu = 0
+            na = 0
+            namenum(TextBox6.Text.Trim, TextBox4.Text.Trim)
+            If nu = 1 Or na = 1 Then
+                Exit Sub
+            End If
+            sfraction(TextBox5.Text.Trim, TextBox6.Text.Trim)
+            date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            Dim new_acom As String = TextBox4.Text.Trim & "  -" & TextBox6.Text.Trim
+            name1 = Modify_table(new_acom)
+            name1 = Modify_table(name1)
+            name1 = Modify_table(name1)
+            insert_table(name1)
+            insert_record8("treetable", TextBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, en, new_acom, des, level1, date1, 0, fi, em1, em2, em2, ph1, ph2, ph3, ph4, ph5, ph6, ph7, ph8, ph9, depo, fkin, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Label36_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1724")
+        End Try
+    End Sub
+
+    Private Sub Label48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label48.Click
+        Label62_MouseMove(sender, Nothing)
+        GroupBox8.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' GroupBox7 (frame Label59): Label44 closes it; Label56 drops the changes and goes on with a
+    ''' pending new voucher or close, as Form14's Label58.
+    ''' </summary>
+    Private Sub Label44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label44.Click
+        Label59_MouseMove(sender, Nothing)
+        GroupBox7.Visible = False
+    End Sub
+
+    Private Sub Label56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label56.Click
+        Label59_MouseMove(sender, Nothing)
+        GroupBox7.Visible = False
+        updat = 0
+        If new1 = 1 Then new1 = 0 : Label26_Click(sender, e)
+        If exi = 1 Then exi = 0 : Label27_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' GroupBox6 (frame Label55): Label52 answers no to adding and carries on with the move that
+    ''' asked (action), as Form14's Label39.
+    ''' </summary>
+    Private Sub Label52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label52.Click
+        Label55_MouseMove(sender, Nothing)
+        GroupBox6.Visible = False
+        xxxl = 0
+        If action = 1 Then
+            Label13_Click(sender, e)
+        ElseIf action = 2 Then
+            Label15_Click(sender, e)
+        ElseIf action = 3 Then
+            Label27_Click(sender, e)
+        End If
+        action = 0
+    End Sub
+
+    Private Sub Label49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label49.Click
+        GroupBox5.Visible = False
+        Label51_MouseMove(sender, Nothing)
+    End Sub
+
+    Private Sub Label45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label45.Click
+        Label47_MouseMove(sender, Nothing)
+        GroupBox4.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Seeds the first grid row with a zero amount when the grid gets focus, as in Form8.
+    ''' </summary>
+    Private Sub DataGrid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Enter
+        Dim row As Integer = DataGrid1.CurrentCell.RowNumber
+        If row = 0 And DataGrid1.Item(row, 0).ToString = "" Then
+            DataGrid1.Item(row, 0) = 0
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Searches the parent account of the new-account panel into ListBox3, as in Form14.
+    ''' </summary>
+    Private Sub TextBox5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Leave
+        Dim dc As New DataSet, zzz As String, str0, str As String
+        zzz = TextBox5.Text
+        ListBox3.Items.Clear()
+        str = "select * from treetable where acom like @acom AND cchek <> 1 order by aname asc"
+        Try
+            Dim ds1 As New SqlDataAdapter(str, CSUD)
+            ' The text is wrapped in % for a contains match. Any % or _ the user types also acts
+            ' as a LIKE wildcard, and empty text matches every non-null name.
+            ds1.SelectCommand.Parameters.AddWithValue("@acom", "%" & zzz & "%")
+            ds1.TableMappings.Add("Table", "treetable")
+            ds1.Fill(dc)
+            Dim ddd As DataTable = dc.Tables("treetable")
+            Dim dw As New DataView(ddd)
+            ListBox3.Visible = True
+            Dim dr As Integer = dc.Tables("treetable").Rows.Count - 1
+            If dr < 0 Then
+                ListBox3.Items.Clear()
+                str0 = "select * from treetable where cchek <> 1  order by aname asc"
+                Dim ds As New SqlDataAdapter(str0, CSUD)
+                ds.TableMappings.Add("Table", "treetable")
+                dc = New DataSet
+                ds.Fill(dc)
+                Dim dar As DataTable = dc.Tables("treetable")
+                Dim dar1 As New DataView(dar)
+                ListBox3.Visible = True
+                dr = dc.Tables("treetable").Rows.Count - 1
+                For i = 0 To dr
+
+                    data_row = dc.Tables("treetable").Rows(i)
+                    ListBox3.Items.Add(data_row.Item("acom"))
+
+                Next i
+                ListBox3.Focus()
+                Exit Sub
+            Else
+                For i = 0 To dr
+                    data_row = dc.Tables("treetable").Rows(i)
+                    ListBox3.Items.Add(data_row.Item("acom"))
+                Next i
+                ListBox3.Focus()
+            End If
+        Catch exc As Exception
+            MessageBox.Show(exc.Message)
+            Exit Sub
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Searches accounts for the search panel GroupBox3 as the name is typed, as in Form14.
+    ''' </summary>
+    Private Sub TextBox10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox10.TextChanged
+        Dim dc As New DataSet, zzz, str As String
+        zzz = TextBox10.Text
+        ListBox1.Items.Clear()
+        str = "select * from treetable where acom like @acom AND cchek <> 2 order by aname asc"
+        Try
+            Dim ds1 As New SqlDataAdapter(str, CSUD)
+            ds1.SelectCommand.Parameters.AddWithValue("@acom", "%" & zzz & "%")
+            ds1.TableMappings.Add("Table", "treetable")
+            ds1.Fill(dc)
+            Dim ddd As DataTable = dc.Tables("treetable")
+            Dim dw As New DataView(ddd)
+            Dim dr As Integer = dc.Tables("treetable").Rows.Count - 1
+            ' With no match the list stays empty and the caret goes to the end, so typing
+            ' continues where it was.
+            If dr < 0 Then TextBox10.Focus() : TextBox10.SelectionStart = TextBox10.Text.Length : TextBox10.SelectionLength = 0 : Exit Sub
+            ' With exactly one match, the box is filled with the full name. Assigning Text raises
+            ' TextChanged again, so the search reruns with that name.
+            If dr = 0 Then
+                data_row = dc.Tables("treetable").Rows(dr)
+                TextBox10.Text = data_row.Item("acom")
+                ListBox1.Items.Add(data_row.Item("acom"))
+                Exit Sub
+            End If
+            If dr > 0 Then
+                For i = 0 To dr
+                    data_row = dc.Tables("treetable").Rows(i)
+                    ListBox1.Items.Add(data_row.Item("acom"))
+                Next i
+                ' Focus selects text in the box; moving the caret to the end with no selection
+                ' keeps the next keystroke from replacing what was typed.
+                TextBox10.Focus()
+                TextBox10.SelectionStart = TextBox10.Text.Length
+                TextBox10.SelectionLength = 0
+            End If
+        Catch exc As Exception
+            MessageBox.Show(exc.Message)
+            Exit Sub
+        End Try
+    End Sub
+
+    Sub lap_datagrid_h()
+        Try
+            cr_h = -1
+            ' The loop bound is only a cap. The loop ends at the first empty cell, or when reading
+            ' past the grid's last row throws. That exception is swallowed and leaves cr_h at the
+            ' count reached so far.
+            For i2 As Integer = 0 To 10000000
+                If DataGrid1.Item(i2, 0).ToString = "" Then
+                    Exit For
+                Else
+                    cr_h = cr_h + 1
+                End If
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Sub delet_hamzaphp(ByVal table_name As String)
+        oCmd = New System.Data.SqlClient.SqlCommand()
+        Dim scn As New SqlConnection(CSUD)
+        oCmd.Connection = scn
+        oCmd.Connection.Open()
+        Dim str As String
+        ' This has no WHERE clause, so every row of the table is removed.
+        str = "delete from " & table_name
+        Dim cmd As SqlCommand = New SqlCommand(str, oCmd.Connection)
+        Try
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4620")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+
+    Public Sub r_print_photo(r_photo As String)
+        Try
+            ' The table is emptied first so it holds only the logo for this print.
+            Call delet_hamzaphp("hamzaphp")
+            data_adapter4 = New SqlDataAdapter("select * from hamzaph where txt = @txt ", CSUD)
+            data_adapter4.SelectCommand.Parameters.AddWithValue("@txt", If(r_photo, ""))
+            data_set4 = New DataSet()
+            data_adapter4.Fill(data_set4)
+            Dim i As Integer = data_set4.Tables(0).Rows.Count - 1
+            ' The stored logo is used only when exactly one row matches. Otherwise the wph.jpg
+            ' file under pp1 is loaded.
+            If i = 0 Then
+                Dim imageBytes2 As Byte() = CType(data_set4.Tables(0).Rows(i)("photo"), Byte())
+                Dim imageStream2 As New IO.MemoryStream(imageBytes2)
+                PictureBox1.Image = System.Drawing.Image.FromStream(imageStream2)
+            Else
+                PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
+            End If
+            Dim ms As New IO.MemoryStream
+            ' Saving with RawFormat keeps the image in the format it was loaded in.
+            PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
+            Dim data() As Byte = ms.GetBuffer
+            ms.Close()
+            Dim con As New SqlConnection(CSUD)
+            Dim cmd2 As New SqlCommand
+            Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
+            Dim scm As New SqlCommand(sql, con)
+            scm.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = data
+            con.Open()
+            scm.ExecuteNonQuery()
+            con.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2807")
+            MsgBox("يوجد خطأ في الشعار", MsgBoxStyle.Exclamation, "DorroRio - A2807")
+        End Try
+    End Sub
+
+    ' Link labels grow bold and underlined under the mouse; each panel's frame label puts its
+    ' links back to regular.
+
+    Private Sub Label29_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label29.MouseMove
+        Label29.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label30_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label30.MouseMove
+        Label30.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label35_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label35.MouseMove
+        Label35.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label36_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label36.MouseMove
+        Label36.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label41_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label41.MouseMove
+        Label41.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label42_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label42.MouseMove
+        Label42.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label43_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label43.MouseMove
+        Label43.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label44_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label44.MouseMove
+        Label44.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label56_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label56.MouseMove
+        Label56.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label57_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label57.MouseMove
+        Label57.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label52_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label52.MouseMove
+        Label52.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label53_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label53.MouseMove
+        Label53.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label48_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label48.MouseMove
+        Label48.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label49_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label49.MouseMove
+        Label49.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label45_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label45.MouseMove
+        Label45.Font = New Font("Arial", 12, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label40_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label40.MouseMove
+        Label29.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label30.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label38_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label38.MouseMove
+        Label35.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label36.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label39_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label39.MouseMove
+        Label41.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label42.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label43.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label59_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label59.MouseMove
+        Label57.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label44.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label56.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label55_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label55.MouseMove
+        Label53.Font = New Font("Arial", 13, FontStyle.Regular)
+        Label52.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label51_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label51.MouseMove
+        Label49.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label47_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label47.MouseMove
+        Label45.Font = New Font("Arial", 13, FontStyle.Regular)
+    End Sub
 End Class

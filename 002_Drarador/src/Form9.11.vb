@@ -476,4 +476,250 @@ Partial Public Class Form9
     End Sub
 
 
+
+    ''' <summary>
+    ''' Search panel GroupBox3 (frame Label29): Label47 takes the chosen account, Label45 closes the
+    ''' panel and clears the line, Label46 opens the new-account panel GroupBox2 (as in Form101).
+    ''' </summary>
+    Private Sub Label47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label47.Click
+        Label29_MouseMove(sender, Nothing)
+        ListBox1_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub Label45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label45.Click
+        Label29_MouseMove(sender, Nothing)
+        TextBox10.Text = ""
+        ListBox1.Items.Clear()
+        GroupBox3.Visible = False
+        DataGrid1.Enabled = True
+        DataGrid1.Focus()
+        Dim k As Integer = DataGrid1.CurrentCell.RowNumber
+        DataGrid1.Item(k, 0) = 0
+        DataGrid1.Item(k, 1) = 0
+        DataGrid1.Item(k, 2) = ""
+        DataGrid1.CurrentCell = New DataGridCell(k, 0)
+    End Sub
+
+    Private Sub Label46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label46.Click
+        Label29_MouseMove(sender, Nothing)
+        Label20.Enabled = False
+        MenuItem3.Enabled = True
+        MenuItem7.Enabled = False
+        GroupBox3.Visible = False
+        GroupBox2.Visible = True
+        TextBox6.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' OK of the new-account panel GroupBox2: asks in GroupBox8, whose Label60 adds the account.
+    ''' </summary>
+    Private Sub Label38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label38.Click
+        Label28_MouseMove(sender, Nothing)
+        GroupBox8.Visible = True
+        GroupBox8.BringToFront()
+        Button3.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Adds the account of the new-account panel GroupBox2 (number TextBox6, name TextBox4, parent
+    ''' TextBox5) to treetable with its own ledger table. namenum stops on a used number or name
+    ''' (GroupBox5); sfraction gives the code and level under the parent and the fields the account
+    ''' takes from it.
+    ''' </summary>
+    Private Sub Label60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label60.Click
+        Label62_MouseMove(sender, Nothing)
+        GroupBox8.Visible = False
+        Try
+            nu = 0
+            na = 0
+            namenum(TextBox6.Text.Trim, TextBox4.Text.Trim)
+            If nu = 1 Or na = 1 Then
+                Exit Sub
+            End If
+            sfraction(TextBox5.Text.Trim, TextBox6.Text.Trim)
+            date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            Dim new_acom As String = TextBox4.Text.Trim & "  -" & TextBox6.Text.Trim
+            name1 = Modify_table(new_acom)
+            name1 = Modify_table(name1)
+            name1 = Modify_table(name1)
+            insert_table(name1)
+            insert_record8("treetable", TextBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, en, new_acom, des, level1, date1, 0, fi, em1, em2, em2, ph1, ph2, ph3, ph4, ph5, ph6, ph7, ph8, ph9, depo, fkin, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Label39_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1724")
+        End Try
+    End Sub
+
+    Private Sub Label54_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label54.Click
+        Label56_MouseMove(sender, Nothing)
+        GroupBox7.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Confirms the pending action recorded in the flags and replays it, as in Form101.
+    ''' </summary>
+    Private Sub Label58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label58.Click
+        Label56_MouseMove(sender, Nothing)
+        GroupBox7.Visible = False
+        updat = 0
+        If bond = 1 Then
+            bond = 0
+            TextBox1_Enter(sender, e)
+        End If
+        If fir = 1 Then
+            fir = 0
+            Label15_Click(sender, e)
+        End If
+        If prev = 1 Then
+            prev = 0
+            Label13_Click(sender, e)
+        End If
+        If nex = 1 Then
+            nex = 0
+            Label14_Click(sender, e)
+        End If
+        If last = 1 Then
+            last = 0
+            Label16_Click(sender, e)
+        End If
+        If new1 = 1 Then
+            new1 = 0
+            Label26_Click(sender, e)
+        End If
+        If exi = 1 Then
+            exi = 0
+            Label27_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub Label30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label30.Click
+        Label52_MouseMove(sender, Nothing)
+        GroupBox6.Visible = False
+        xxxl = 0
+        If action = 1 Then
+            Label13_Click(sender, e)
+        ElseIf action = 2 Then
+            Label15_Click(sender, e)
+        ElseIf action = 3 Then
+            Label27_Click(sender, e)
+        End If
+        action = 0
+    End Sub
+
+    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click
+        Label32_MouseMove(sender, Nothing)
+        GroupBox4.Visible = False
+    End Sub
+
+    Private Sub Label34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label34.Click
+        GroupBox5.Visible = False
+        Label49_MouseMove(sender, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Copies the voucher named in TextBox1 into tbill (one row per line) and tbill1 (header) and
+    ''' opens the preview form, as Form101 does; the header follows the daily-voucher settings.
+    ''' </summary>
+    Private Sub Label48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label48.Click
+        Try
+            Dim rscoll As New DataSet
+            Dim string2 As String = "select * from bond4 where bnumber = @bnumber"
+            Dim g As Integer
+            Dim dater2 As New SqlClient.SqlDataAdapter(string2, CSUD)
+            dater2.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(TextBox1.Text))
+            dater2.Fill(rscoll)
+            g = rscoll.Tables(0).Rows.Count - 1
+            ListBox7.Items.Clear()
+            ListBox8.Items.Clear()
+            Dim f2, s2 As String
+            For k = 0 To g
+                data_row = rscoll.Tables(0).Rows(k)
+                f2 = data_row.Item("debt").ToString
+                s2 = data_row.Item("credit").ToString
+                If f2 = 0 Then f2 = " "
+                If s2 = 0 Then s2 = " "
+                ListBox7.Items.Add(f2)
+                ListBox7.Items.Add(s2)
+                ListBox7.Items.Add(data_row.Item("acount").ToString.Trim)
+                ListBox7.Items.Add(data_row.Item("declaration"))
+                ListBox7.Items.Add(data_row.Item("dedate"))
+            Next
+            ListBox8.Items.Add(data_row.Item("bnote"))
+            ListBox8.Items.Add(data_row.Item("dedate"))
+            If dai_num = 1 Then
+                ListBox8.Items.Add(data_row.Item("bnumber").ToString.Trim)
+            Else
+                ListBox8.Items.Add("")
+            End If
+            ListBox8.Items.Add(data_row.Item("bkind"))
+            ListBox8.Items.Add(data_row.Item("gacount"))
+            For k = 0 To g
+                insert_record3("tbill", ListBox7.Items(5 * k), ListBox7.Items(5 * k + 1), ListBox7.Items(5 * k + 2), ListBox7.Items(5 * k + 3), ListBox7.Items(5 * k + 4))
+            Next
+            Dim bb, cc, dd, kk As String
+            If dai_exbal = 1 Then
+                bb = Label11.Text
+                cc = Label12.Text
+            Else
+                bb = ""
+                cc = ""
+            End If
+            If dai_nobal = 1 Then
+                dd = Label9.Text
+                kk = Label10.Text
+            Else
+                dd = ""
+                kk = ""
+            End If
+            insert_record4("tbill1", ListBox8.Items(0), ListBox8.Items(1), ListBox8.Items(2), ListBox8.Items(3), ListBox8.Items(4), dai_nam, dai_note, bb, cc, dd, kk, Label9.Text, Label10.Text)
+            Dim ff As New Form18
+            bond_kind = "bond4"
+            ff.Text = "معاينة سند يومية"
+            ff.Show()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1954")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Link labels grow to 14 point bold underlined under the mouse; the frame label of each
+    ''' panel puts its links back to 13 point regular (as in Form101).
+    ''' </summary>
+    Private Sub Label35_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label35.MouseMove
+        Label35.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label36_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label36.MouseMove
+        Label36.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseMove
+        Label35.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+        Label36.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label38_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label38.MouseMove
+        Label38.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label39_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label39.MouseMove
+        Label39.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label28_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label28.MouseMove
+        Label38.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+        Label39.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+    End Sub
+
+    Private Sub Label47_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label47.MouseMove
+        Label47.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label45_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label45.MouseMove
+        Label45.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
+
+    Private Sub Label46_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label46.MouseMove
+        Label46.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    End Sub
 End Class
