@@ -235,4 +235,12 @@ Partial Public Class Form17
         Label4.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
         Label5.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
     End Sub
+
+    ''' <summary>
+    ''' Label29 is declared with Label30 and Label31, the preview link and its hover frame; a
+    ''' click on it opens the same preview of the chosen final report.
+    ''' </summary>
+    Private Sub Label29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label29.Click
+        Label30_Click(sender, e)
+    End Sub
 End Class
