@@ -20,7 +20,7 @@ Partial Public Class Form113
             data_adapter4.Fill(data_set4)
 
             kk4 = data_set4.Tables(0).Rows.Count - 1
-            For xx = 0 To kk4
+            For xx As Integer = 0 To kk4
 
                 data_row4 = data_set4.Tables(0).Rows(xx)
 

@@ -35,6 +35,8 @@ Partial Public Class Form13
     Dim mnuColoring As New MenuColoring
     Dim doo As Integer = 1
     Dim nb As Boolean = False
+    Dim frk, frk1, frke, dname, old_name, old_nu, old_mg, old_frk As String
+    Dim llev, llev1, lleve, nh, ham, NFI As Integer
 
     Public Sub New()
         InitializeComponent()

@@ -77,6 +77,9 @@ Partial Public Class Form240
     Dim kk4 As Integer
     Dim kk3 As Integer
     Dim kk1 As Integer
+    Dim card1, card2, card3, card4, card5, card6, card7, card8, card9, card10, card11, card12 As String
+    Dim accc1, accc2, accc3, accc4, accc5, accc6, accc7, accc8, accc9, accc10, accc11, accc12 As String
+    Dim amount1, amount2, amount3, amount4, amount5, amount6, amount7, amount8, amount9, amount10, amount11, amount12 As Decimal
 
     ''' <summary>
     ''' Sets bill123 to bill120 percent of bill104 on every bill2 row whose bill84 is the

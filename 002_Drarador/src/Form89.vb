@@ -22,6 +22,10 @@ Partial Public Class Form89
     Dim data_set14 As New DataSet
     Dim data_set19 As New DataSet
     Public item As New ListViewItem
+    Dim nnb, sere, taab As Integer
+    Dim snnb, xx, tkd, ntkd, ntkd3, tt13, tt22 As String
+    Dim deb1, cre1, bal1 As Decimal
+    Dim ss1 As Double
 
     Public Sub New()
         InitializeComponent()

@@ -24,6 +24,7 @@ Partial Public Class Form98
     Dim num, pr, com, en, fi, em1, em2, adate, des, fffra As String
     Dim car, da, f, updat, last, exi, first, lin As Integer
     Dim c, d As Decimal
+    Dim xx, yy, new_acounts As Integer
 
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label

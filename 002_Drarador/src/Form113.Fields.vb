@@ -1,0 +1,32 @@
+Partial Public Class Form113
+    Dim xx As String
+    Dim xx1 As String
+    Dim xx2 As String
+    Dim xx3 As String
+    Dim xx4 As String
+    Dim xx5 As String
+    Dim xx6 As String
+    Dim xx7 As String
+    Dim xx8 As String
+    Dim xxx As String
+    Dim selected_mat As String = ""
+    Dim oname_e As String
+    Dim oname_n As String
+    Dim oname_a As String
+    Dim lod_date As String
+    Dim kindn As String
+    Dim tdd As String
+    Dim r_ser1 As String
+    Dim cuti As Integer
+    Dim xnew As Integer
+    Dim outsel As Integer
+    Dim NFI As Integer
+    Dim ki As Integer
+    Dim khkh As Integer
+    Dim kkk As Integer
+    Dim come As Integer
+    Dim updat As Integer
+    Dim exi As Integer
+    Dim info_f As Integer
+    Dim foc As Integer
+End Class
