@@ -32,6 +32,8 @@ Partial Public Class Form1
 
     Dim desk_b As Integer = 0
 
+    Dim main_title As String = "DorroRio"
+
     ''' <summary>
     ''' Field initializers such as the data sets run before this body. Every control field stays
     ''' Nothing until InitializeComponent runs, so no control may be touched before this call.

@@ -422,7 +422,7 @@ Partial Public Class Form1
             For i = 0 To kk13
                 data_row13 = data_set13.Tables(0).Rows(i)
 
-                todat = Todate5(data_row13("bdate"), " yyyy/MM/dd")
+                todat = Todate2(data_row13("bdate"), " yyyy/MM/dd")
 
                 ' One formatted value goes into bdate, v_end, bill14 and bill37, each by its own
                 ' update and connection, keyed by serial. update_record20 reports its own

@@ -1,5 +1,4 @@
 Imports Microsoft.VisualBasic.FileIO
-Imports Microsoft.VisualBasic.FileIO.SearchOption
 Imports Microsoft.VisualBasic.FileIO.FileSystem
 Imports zxing
 Imports System.IO
@@ -135,15 +134,15 @@ Partial Public Class Form1
             '======================================================================================
             If on_code = "on" Or on_code = "on1" Or on_code = "on2" Then
                 ver_net = 3
-                SaveSetting("Drarador2004", "Sami_Hassan", "ver", "3")
+                SaveSetting("Drarador2004", "Karim_Nader", "ver", "3")
             Else
-                ver_net = GetSetting("Drarador2004", "Sami_Hassan", "ver", "")
+                ver_net = GetSetting("Drarador2004", "Karim_Nader", "ver", "")
             End If
             ' And binds tighter than Or, so this reads as ver "3" combined with cl0, cl1 or cl2.
             ' It runs after the block above, so it only fires when the stored setting was "3". It
             ' then downgrades the setting to "2" and saves it.
             If ver_net = "3" And on_code = "cl0" Or ver_net = "3" And on_code = "cl1" Or ver_net = "3" And on_code = "cl2" Then
-                SaveSetting("Drarador2004", "Sami_Hassan", "ver", "2")
+                SaveSetting("Drarador2004", "Karim_Nader", "ver", "2")
                 ver_net = "2"
             End If
 

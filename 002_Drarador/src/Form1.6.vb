@@ -233,7 +233,7 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
 
-            SaveSetting("Drarador2004", "Sample_User", "close_lan", close_lan)
+            SaveSetting("Drarador2004", "Karim_Nader", "close_lan", close_lan)
             Try
                 oCmd_CSDD.Connection.Close()
                 oCmd_CSMD.Connection.Close()
@@ -430,8 +430,8 @@ Partial Public Class Form1
                 ' If ver_net is above 1 and status is neither AZ nor WS, the stored version is
                 ' cleared and reread, so no reminder or lock applies on this tick.
                 If ver_net > 1 And status <> "AZ" And status <> "WS" Then
-                    SaveSetting("Drarador2004", "Sample_User", "ver", "")
-                    ver_net = GetSetting("Drarador2004", "Sample_User", "ver", "")
+                    SaveSetting("Drarador2004", "Karim_Nader", "ver", "")
+                    ver_net = GetSetting("Drarador2004", "Karim_Nader", "ver", "")
                 ElseIf ver_net = "2" Then
                     If vld_date1 <> "open97" Then
                         ' Reminder window: clod_Ddate <= vld_date1 <= clod_Ddate1. Below

@@ -257,7 +257,7 @@ Partial Public Class Form10
 
             ' SaveSetting writes under the current Windows user, so other users on the same
             ' machine keep their own flat1.
-            SaveSetting("Drarador2004", "Default_User", "flat1", flat1)
+            SaveSetting("Drarador2004", "Karim_Nader", "flat1", flat1)
             update_record2("sys", flat2, c)
 
             MsgBox("لقد تم تعديل خيارات الملف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")

@@ -367,7 +367,7 @@ Partial Public Class Form132
             My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
             My.Computer.Registry.CurrentUser.OpenSubKey(SettingsKey, True).SetValue("Program Language", "de")
             close_lan = 1
-            SaveSetting("Drarador2004", "SyvoLix", "close_lan", close_lan)
+            SaveSetting("Drarador2004", "Karim_Nader", "close_lan", close_lan)
             AppRestart = True
             Application.Restart()
             CheckBoxItem2.Checked = False
@@ -380,7 +380,7 @@ Partial Public Class Form132
             My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
             My.Computer.Registry.CurrentUser.OpenSubKey(SettingsKey, True).SetValue("Program Language", "En")
             close_lan = 2
-            SaveSetting("Drarador2004", "SyvoLix", "close_lan", close_lan)
+            SaveSetting("Drarador2004", "Karim_Nader", "close_lan", close_lan)
             AppRestart = True
             Application.Restart()
             CheckBoxItem1.Checked = False

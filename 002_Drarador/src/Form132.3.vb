@@ -63,7 +63,7 @@ Partial Public Class Form132
             If System.Windows.Forms.MessageBox.Show(na1, te1, System.Windows.Forms.MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes Then
 
                 Try
-                    SaveSetting("Drarador2004", "Sample_User", "close_lan", CStr(close_lan))
+                    SaveSetting("Drarador2004", "Karim_Nader", "close_lan", CStr(close_lan))
                     oCmd_CSDD.Connection.Close()
 
                     oCmd_CSMD.Connection.Close()
@@ -110,24 +110,24 @@ Partial Public Class Form132
             ' folder only when the file name is nine characters long.
             pp1 = pp.Substring(0, pp.Length - 9)
             Try
-                file_loc = GetSetting("Drarador2004", "Sample_User", "location", "")
-                server_name = GetSetting("Drarador2004", "Sample_User", "Server", "")
-                regserial = GetSetting("Drarador2004", "Sample_User", "number", "")
-                pc_name = GetSetting("Drarador2004", "Sample_User", "PC", "")
-                ver_net = GetSetting("Drarador2004", "Sample_User", "ver", "")
+                file_loc = GetSetting("Drarador2004", "Karim_Nader", "location", "")
+                server_name = GetSetting("Drarador2004", "Karim_Nader", "Server", "")
+                regserial = GetSetting("Drarador2004", "Karim_Nader", "number", "")
+                pc_name = GetSetting("Drarador2004", "Karim_Nader", "PC", "")
+                ver_net = GetSetting("Drarador2004", "Karim_Nader", "ver", "")
                 Try
                     ' When the stored text does not convert to close_lan's type, the current value
                     ' is kept and written back, so the next start reads a valid setting.
-                    close_lan = GetSetting("Drarador2004", "Sample_User", "close_lan", "")
+                    close_lan = GetSetting("Drarador2004", "Karim_Nader", "close_lan", "")
                 Catch ex As Exception
-                    SaveSetting("Drarador2004", "Sample_User", "close_lan", CStr(close_lan))
+                    SaveSetting("Drarador2004", "Karim_Nader", "close_lan", CStr(close_lan))
                 End Try
 
-                flat1 = GetSetting("Drarador2004", "Sample_User", "flat1", "")
+                flat1 = GetSetting("Drarador2004", "Karim_Nader", "flat1", "")
                 ' A missing flat1 defaults to 0 and is stored at once.
                 If flat1 = "" Then
                     flat1 = 0
-                    SaveSetting("Drarador2004", "Sample_User", "flat1", flat1)
+                    SaveSetting("Drarador2004", "Karim_Nader", "flat1", flat1)
                 End If
                 '// this block of code will create the key if it does not exist
                 My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
@@ -156,7 +156,7 @@ Partial Public Class Form132
                 ' panel. The catch below does the same for any failure while reading settings.
                 If server_name = "" Then
                     server_exist = 1
-                    SaveSetting("Drarador2004", "Sample_User", "close_lan", CStr(close_lan))
+                    SaveSetting("Drarador2004", "Karim_Nader", "close_lan", CStr(close_lan))
                     Me.GroupBox12.Visible = True
                     Me.GroupBox12.BringToFront()
                     Button20.Select()
@@ -164,7 +164,7 @@ Partial Public Class Form132
                 End If
             Catch ex As Exception
                 server_exist = 1
-                SaveSetting("Drarador2004", "Sample_User", "close_lan", CStr(close_lan))
+                SaveSetting("Drarador2004", "Karim_Nader", "close_lan", CStr(close_lan))
                 Me.GroupBox12.Visible = True
                 Me.GroupBox12.BringToFront()
                 Button20.Select()

@@ -151,7 +151,7 @@ Public Class Form63
             kk = (data_set.Tables(0).Rows.Count - 1)
             data_row = data_set.Tables(0).Rows(kk)
             regserial = data_row("serial")
-            SaveSetting("Drarador2004", "SyvoLix", "number", regserial)
+            SaveSetting("Drarador2004", "Karim_Nader", "number", regserial)
         End If
 
         ' demo1 = 0 accepts the key and demo1 = 1 rejects it. Only the rejected path leaves before
@@ -194,7 +194,7 @@ Public Class Form63
                     kk = (data_set.Tables(0).Rows.Count - 1)
                     data_row = data_set.Tables(0).Rows(kk)
                     regserial = data_row("serial")
-                    SaveSetting("Drarador2004", "SyvoLix", "number", regserial)
+                    SaveSetting("Drarador2004", "Karim_Nader", "number", regserial)
                 Catch Err As Exception
                     MessageBox.Show(Err.Message)
                 End Try
@@ -550,7 +550,7 @@ Public Class Form63
         TextBox29.Text = ""
         come_from = 3
         regserial = "100"
-        SaveSetting("Drarador2004", "SyvoLix", "number", regserial)
+        SaveSetting("Drarador2004", "Karim_Nader", "number", regserial)
         delet_record("regestration")
     End Sub
     Sub delet_record(ByVal table_name As String)

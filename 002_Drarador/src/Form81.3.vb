@@ -216,7 +216,7 @@ Partial Public Class Form81
             End If
             ' This writes the value pc_on_code held before this click. It is written again below,
             ' after the radio buttons have been read.
-            SaveSetting("Drarador2004", "SyvoLix", "cox", pc_on_code)
+            SaveSetting("Drarador2004", "Karim_Nader", "cox", pc_on_code)
             ' If none of these is checked, pc_on_code keeps its earlier value.
             If RadioButton5.Checked = True Then
                 pc_on_code = 1
@@ -247,10 +247,10 @@ Partial Public Class Form81
             ElseIf kind_ver = "4" Then
                 server_name = TXT_T
             End If
-            SaveSetting("Drarador2004", "SyvoLix", "Server", server_name)
-            SaveSetting("Drarador2004", "SyvoLix", "PC", pc_name)
-            SaveSetting("Drarador2004", "SyvoLix", "ver", kind_ver)
-            SaveSetting("Drarador2004", "SyvoLix", "cox", pc_on_code)
+            SaveSetting("Drarador2004", "Karim_Nader", "Server", server_name)
+            SaveSetting("Drarador2004", "Karim_Nader", "PC", pc_name)
+            SaveSetting("Drarador2004", "Karim_Nader", "ver", kind_ver)
+            SaveSetting("Drarador2004", "Karim_Nader", "cox", pc_on_code)
 
             ' Only the first two characters (drive letter and colon) are stored, so a drive string
             ' such as "c: [label]" is saved as "c:". The comparison uses the full drive string.
@@ -258,12 +258,12 @@ Partial Public Class Form81
                 ' Substring(0, 2) throws on a drive string shorter than two characters, and the
                 ' outer handler reports it.
                 file_loc = DriveListBox1.Drive.ToString.Substring(0, 2)
-                SaveSetting("Drarador2004", "SyvoLix", "location", file_loc)
+                SaveSetting("Drarador2004", "Karim_Nader", "location", file_loc)
                 ' An empty serial is saved as "1".
                 If regserial = "" Then
                     regserial = "1"
                 End If
-                SaveSetting("Drarador2004", "SyvoLix", "number", regserial)
+                SaveSetting("Drarador2004", "Karim_Nader", "number", regserial)
             End If
             Dim ss As String
 

@@ -174,15 +174,15 @@ Partial Public Class Form81
             '=======================================================================================================================================================================
             If on_code = "on" Or on_code = "on1" Or on_code = "on2" Then
                 ver_net = 3
-                SaveSetting("Drarador2004", "Vendor_Settings", "ver", "3")
+                SaveSetting("Drarador2004", "Karim_Nader", "ver", "3")
 
             Else
                 ' With no stored value, ver_net becomes "", which maps to SQLEXPRESS below.
-                ver_net = GetSetting("Drarador2004", "Vendor_Settings", "ver", "")
+                ver_net = GetSetting("Drarador2004", "Karim_Nader", "ver", "")
             End If
             '=======================================================================================================================================================================
             If (ver_net = "3" And on_code = "cl0") Or (ver_net = "3" And on_code = "cl1") Or (ver_net = "3" And on_code = "cl2") Then
-                SaveSetting("Drarador2004", "Vendor_Settings", "ver", "2")
+                SaveSetting("Drarador2004", "Karim_Nader", "ver", "2")
                 ver_net = "2"
             End If
             USB_Naem = GetSetting("Device_Settings", "USB", "NAME", "")

@@ -769,4 +769,54 @@ Module Module13
         Catch ex As Exception
         End Try
     End Function
+    ''' <summary>
+    ''' Serial tables that Vbv1 tries after Vbv01, in the order Vbv04, Vbv02, Vbv03. They are laid out
+    ''' as Vbv01, but hold no customer entries, so every serial takes the unregistered branch and the
+    ''' check keeps failing for it.
+    ''' </summary>
+    Public Function Vbv02(ByVal t1 As String)
+        disk_f = t1
+        demo1 = 1
+        cb3 = 10
+        If close_lan = "1" Then
+            tarkhname = "غير مسجل"
+        ElseIf close_lan = "2" Then
+            tarkhname = "Unregistered"
+        ElseIf close_lan = "3" Then
+            tarkhname = "غير مسجل"
+        End If
+        vld_date = "open97"
+        vld_date1 = "open97"
+        OutOfvalue = "9"
+    End Function
+    Public Function Vbv03(ByVal t1 As String)
+        disk_f = t1
+        demo1 = 1
+        cb3 = 10
+        If close_lan = "1" Then
+            tarkhname = "غير مسجل"
+        ElseIf close_lan = "2" Then
+            tarkhname = "Unregistered"
+        ElseIf close_lan = "3" Then
+            tarkhname = "غير مسجل"
+        End If
+        vld_date = "open97"
+        vld_date1 = "open97"
+        OutOfvalue = "9"
+    End Function
+    Public Function Vbv04(ByVal t1 As String)
+        disk_f = t1
+        demo1 = 1
+        cb3 = 10
+        If close_lan = "1" Then
+            tarkhname = "غير مسجل"
+        ElseIf close_lan = "2" Then
+            tarkhname = "Unregistered"
+        ElseIf close_lan = "3" Then
+            tarkhname = "غير مسجل"
+        End If
+        vld_date = "open97"
+        vld_date1 = "open97"
+        OutOfvalue = "9"
+    End Function
 End Module
