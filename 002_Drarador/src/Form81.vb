@@ -62,6 +62,7 @@ Partial Public Class Form81
     Dim data_set301 As New DataSet
     Dim data_set10 As New DataSet
     Dim data_set11 As New DataSet
+    Dim kind_ver, comp_server1, acc1_code1 As String
 
     Public Sub New()
 

@@ -1028,6 +1028,13 @@ Module Module1
         Return old_num
     End Function
     ''' <summary>
+    ''' Reads the machine key (Get_EveryThing1) before the codes of a registration for owner and serial
+    ''' are checked; the check itself is In_code1's.
+    ''' </summary>
+    Public Function Get_EveryThing(ByVal owner As String, ByVal serial As String)
+        Get_EveryThing = Get_EveryThing1()
+    End Function
+    ''' <summary>
     ''' Builds the machine key from the processor ID followed by the mainboard serial. It also keeps
     ''' the two parts in f_disk1 and f_disk2. Errors show A5696 and leave the result Nothing.
     ''' </summary>

@@ -318,6 +318,20 @@ Module Module13
         ppr = (preci * 100) / precmax
     End Function
     ''' <summary>
+    ''' The trial check the work areas run before they show the demo notice: while the copy runs as a
+    ''' demo and a protection drive was found at start, that drive is checked again through Gf1.
+    ''' </summary>
+    Sub chyuio()
+        If demo1 = 1 And drive_bak <> "" Then demo1 = Gf1(drive_bak)
+    End Sub
+    ''' <summary>
+    ''' The licence server's host that TXT_T starts with. It is not in these files, so none is given:
+    ''' the licence connections built on TXT_T refuse, until the cloud modes download a host.
+    ''' </summary>
+    Function fyhtr() As String
+        Return ""
+    End Function
+    ''' <summary>
     ''' Checks one given drive. demo1 is read right after Vbv1: 0 keeps the drive in drive_bak, and
     ''' anything else resets it to 1. If no serial is found, demo1 is returned as it was before the
     ''' call.

@@ -9,6 +9,8 @@ Imports System.Math
 Module Module2
 
     Public ff261_lode As String
+    Public code_5002 As String
+    Public code_5003 As String
     Public code_5004 As String
     Public my_11 As String = "3"
     ''' <summary>
