@@ -35,7 +35,7 @@ Partial Public Class Form115
             Lap_datagridveiw1()
             Get_number("bill")
             ' The save is logged under new_number before any invoice rows are written.
-            Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "اضافة", "Save", "فواتير المشتريات", "Purchase invoice", reselw, rsbar, new_number, Drarador_PC_Name, Drarador_IP_Address, tarkhname)
+            Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "اضافة", "Save", "فواتير المشتريات", "Purchase invoice", reselw, rsbar, new_number, Drarador_PC_Name, Drarador_IP_Address, tarkhname, "", "", "", "", "", "", "", "", "", "")
             ' The history key is the highest existing bar plus one, or 1 on an empty table.
             ' Example: a top bar of 41 gives orderz 42. The same orderz is passed to every bill,
             ' item, ledger and daily row written below, which ties them to this history entry.
@@ -70,7 +70,7 @@ Partial Public Class Form115
             bas1 = ToolStripLabel3.Text.Trim
             bas7 = datese
             Dim bas6 As String = new_date
-            Insert_record69("history", orderz, bas8, bas71, bas1, bas7, bas6, namze, kind_m)
+            Insert_record69("history", orderz, bas8, bas71, bas1, bas7, bas6, namze, kind_m, "", "")
             scub = TextBox7.Text.Trim
             box1 = Modify_table(ComboBox4.Text)
             box1 = Modify_table(box1)
@@ -301,15 +301,15 @@ Partial Public Class Form115
                                        DataGridView1.Rows(i).Cells("Column20").Value, orderz, Label22.Text, 0, Label23.Text, tt_time, DataGridView1.Rows(i).Cells("Column5").Value, DataGridView1.Rows(i).Cells("Column6").Value, _
                                      ComboBox19.Text.Trim, "0", bas64, defaa, defaa1, DataGridView1.Rows(i).Cells("Column15").Value, DataGridView1.Rows(i).Cells("Column18").Value, DataGridView1.Rows(i).Cells("Column21").Value, DataGridView1.Rows(i).Cells("Column20").Value, _
                                     code_m, Label16.Text, ComboBox11.Text, TextBox4.Text.Trim, "0",
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ToolStripComboBox2.Text, , , , , raes,
-                                    , , , , , , , , , , ToolStripComboBox4.Text,
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ,
-                                    , DataGridView1.Rows(i).Cells("Column22").Value, DataGridView1.Rows(i).Cells("Column23").Value, _
-                                       DataGridView1.Rows(i).Cells("Column24").Value, DataGridView1.Rows(i).Cells("Column25").Value, DataGridView1.Rows(i).Cells("Column26").Value, DataGridView1.Rows(i).Cells("Column27").Value)
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", ToolStripComboBox2.Text, "", "", "", "", raes,
+                                    "", "", "", "", "", "", "", "", "", "", ToolStripComboBox4.Text,
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", DataGridView1.Rows(i).Cells("Column22").Value, DataGridView1.Rows(i).Cells("Column23").Value, _
+                                       DataGridView1.Rows(i).Cells("Column24").Value, DataGridView1.Rows(i).Cells("Column25").Value, DataGridView1.Rows(i).Cells("Column26").Value, DataGridView1.Rows(i).Cells("Column27").Value, "", "", "", "", "", "", "", "", "")
 
                         Insert_record(name2, new_number, TextBox2.Text.Trim, _
                                      type_r, 0, ComboBox8.Text, ComboBox3.Text, TextBox1.Text.Trim, _
@@ -344,15 +344,15 @@ Partial Public Class Form115
                                        DataGridView1.Rows(i).Cells("Column20").Value, orderz, Label22.Text, 0, Label23.Text, tt_time, DataGridView1.Rows(i).Cells("Column5").Value, DataGridView1.Rows(i).Cells("Column6").Value, _
                                      ComboBox19.Text.Trim, "0", bas64, defaa, defaa1, DataGridView1.Rows(i).Cells("Column15").Value, DataGridView1.Rows(i).Cells("Column18").Value, DataGridView1.Rows(i).Cells("Column21").Value, DataGridView1.Rows(i).Cells("Column20").Value, _
                                     code_m, Label16.Text, ComboBox11.Text, TextBox4.Text.Trim, "0",
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ToolStripComboBox2.Text, , , , , raes,
-                                    , , , , , , , , , , ToolStripComboBox4.Text,
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ,
-                                    , , , , , , , , , ,
-                                    , DataGridView1.Rows(i).Cells("Column22").Value, DataGridView1.Rows(i).Cells("Column23").Value, _
-                                       DataGridView1.Rows(i).Cells("Column24").Value, DataGridView1.Rows(i).Cells("Column25").Value, DataGridView1.Rows(i).Cells("Column26").Value, DataGridView1.Rows(i).Cells("Column27").Value)
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", ToolStripComboBox2.Text, "", "", "", "", raes,
+                                    "", "", "", "", "", "", "", "", "", "", ToolStripComboBox4.Text,
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", "", "", "", "", "", "", "", "", "",
+                                    "", DataGridView1.Rows(i).Cells("Column22").Value, DataGridView1.Rows(i).Cells("Column23").Value, _
+                                       DataGridView1.Rows(i).Cells("Column24").Value, DataGridView1.Rows(i).Cells("Column25").Value, DataGridView1.Rows(i).Cells("Column26").Value, DataGridView1.Rows(i).Cells("Column27").Value, "", "", "", "", "", "", "", "", "")
 
                         ' Unlike the msh 1/6 call, this one passes gt3 in the slot before the
                         ' second gt3, where the other passes 0.
@@ -378,7 +378,7 @@ Partial Public Class Form115
 
 
                         Insert_record3("libraa19", new_number, DataGridView1.Rows(i).Cells("Column1").Value, DataGridView1.Rows(i).Cells("Column27").Value, _
-                                       ToolStripComboBox2.Text, datese, user_name, "Purchases", "1", , )
+                                       ToolStripComboBox2.Text, datese, user_name, "Purchases", "1", "", "")
 
                     End If
                     Dim mcur3, mcur14, mcur15, mcurr As Decimal
@@ -406,22 +406,22 @@ Partial Public Class Form115
 
                     If msh = "1" Or msh = 6 Then
 
-                        Insert_record1(m_count1, mcur3, "0", "فاتورة شراء", type_r, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, d_mklfa, mcurr, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                       , ToolStripComboBox4.Text, , , , , , , )
+                        Insert_record1(m_count1, mcur3, "0", "فاتورة شراء", type_r, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, mcurr, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                       , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                         If mcur14 > 0 Then
-                            Insert_record1(m_count11, "0", mcur14, "فاتورة شراء", type_r, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, c_mklfa, 0, mcur15, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                        , ToolStripComboBox4.Text, , , , , , , )
+                            Insert_record1(m_count11, "0", mcur14, "فاتورة شراء", type_r, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, c_mklfa, 0, mcur15, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                        , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                         End If
                     ElseIf msh = 5 Then
                         mymax = Modify_table(var4)
                         mymax = Modify_table(mymax)
                         mymax = Modify_table(mymax)
 
-                        Insert_record1(mymax, mcur3, "0", "فاتورة شراء", decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, d_mklfa, mcurr, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                       , ToolStripComboBox4.Text, , , , , , , )
+                        Insert_record1(mymax, mcur3, "0", "فاتورة شراء", decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, mcurr, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                       , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
-                        Insert_record9("daily", mcur3, "0", var4, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                         , ToolStripComboBox4.Text, , , , , , , , )
+                        Insert_record9("daily", mcur3, "0", var4, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                         , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
                         ' total5 collects only msh 5 amounts, so the inventory daily entry after
                         ' the loop can leave them out.
@@ -469,78 +469,78 @@ Partial Public Class Form115
             ' mcur9, no inventory line is written.
             If total5 <> mcur9 Then
                 If total5 > 0 Then
-                    Insert_record9("daily", mcur9 - total5, "0", ComboBox7.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-               , ToolStripComboBox4.Text, , , , , , , , )
+                    Insert_record9("daily", mcur9 - total5, "0", ComboBox7.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+               , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                 Else
-                    Insert_record9("daily", mcur5, "0", ComboBox7.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                     , ToolStripComboBox4.Text, , , , , , , , )
+                    Insert_record9("daily", mcur5, "0", ComboBox7.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                     , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                 End If
             End If
 
             ' VAT is posted only when bas653 is "1" and the converted VAT is not zero.
             If bas653 = "1" And mcur10 <> 0 Then
-                Insert_record1(ACC_VAT, mcur10, "0", , decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, , 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                      , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(ACC_VAT, mcur10, "0", "", decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, "", 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                      , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
-                Insert_record9("daily", mcur10, "0", ComboBox11.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                      , ToolStripComboBox4.Text, , , , , , , , )
+                Insert_record9("daily", mcur10, "0", ComboBox11.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                      , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
             End If
 
 
-            Insert_record9("daily", "0", mcur6, mtpx, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                     , ToolStripComboBox4.Text, , , , , , , , )
+            Insert_record9("daily", "0", mcur6, mtpx, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                     , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
             ' A credit purchase leaves the amount owing on the supplier. A cash purchase with a
             ' supplier name posts the invoice and its payment on the supplier, then credits the
             ' cash drawer box1. Without a supplier name, only the drawer is credited.
             If type_fat = "شراء آجل" Then
-                Insert_record1(name1, "0", mcur6, TextBox2.Text.Trim, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(name1, "0", mcur6, TextBox2.Text.Trim, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
             ElseIf type_fat = "شراء نقدي" And TextBox2.Text.Trim <> "" Then
 
-                Insert_record1(name1, "0", mcur6, TextBox2.Text, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-              , ToolStripComboBox4.Text, , , , , , , )
-                Insert_record1(name1, mcur6, "0", TextBox2.Text, "سداد قيمة فاتورة نقدية المستند", datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, , TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                 , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(name1, "0", mcur6, TextBox2.Text, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+              , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
+                Insert_record1(name1, mcur6, "0", TextBox2.Text, "سداد قيمة فاتورة نقدية المستند", datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, "", TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                 , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
-                Insert_record9("daily", mcur6, "0", mtpx, "سداد قيمة فاتورة نقدية المستند", datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                      , ToolStripComboBox4.Text, , , , , , , , )
+                Insert_record9("daily", mcur6, "0", mtpx, "سداد قيمة فاتورة نقدية المستند", datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                      , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
                 ' Both cash drawer credits use old_orderz, while every other entry uses orderz.
-                Insert_record1(box1, "0", mcur6, TextBox2.Text, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, old_orderz, 0, , 0, , 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                 , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(box1, "0", mcur6, TextBox2.Text, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, old_orderz, 0, "", 0, "", 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                 , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
-                Insert_record9("daily", "0", mcur6, ComboBox4.Text, "سداد قيمة فاتورة نقدية المستند", datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                      , ToolStripComboBox4.Text, , , , , , , , )
+                Insert_record9("daily", "0", mcur6, ComboBox4.Text, "سداد قيمة فاتورة نقدية المستند", datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                      , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
             ElseIf type_fat = "شراء نقدي" And TextBox2.Text.Trim = "" Then
-                Insert_record1(box1, "0", mcur6, TextBox2.Text, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, old_orderz, 0, , 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                 , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(box1, "0", mcur6, TextBox2.Text, decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                 , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
             End If
 
             ' The earned discount is credited only when Label2 is not exactly "0".
             If Label2.Text <> "0" Then
-                Insert_record1(m_count2, "0", mcur7, TextBox2.Text.Trim, "خصم مكتسب فاتورة شراء " & decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, , 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-               , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(m_count2, "0", mcur7, TextBox2.Text.Trim, "خصم مكتسب فاتورة شراء " & decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, "", 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+               , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
-                Insert_record9("daily", "0", mcur7, ComboBox8.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                      , ToolStripComboBox4.Text, , , , , , , , )
+                Insert_record9("daily", "0", mcur7, ComboBox8.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                      , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
             End If
             ' Transport costs are debited to the expense account and credited to box3 unless
             ' TextBox8 is exactly "0".
             If TextBox8.Text.Trim <> "0" Then
-                Insert_record1(m_count3, mcur8, "0", ComboBox9.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-                  , ToolStripComboBox4.Text, , , , , , , )
-                Insert_record1(box3, "0", mcur8, ComboBox10.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, , 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, , , , ToolStripComboBox2.Text.Trim, _
-            , ToolStripComboBox4.Text, , , , , , , )
+                Insert_record1(m_count3, mcur8, "0", ComboBox9.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+                  , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
+                Insert_record1(box3, "0", mcur8, ComboBox10.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, new_number, type_fat, TextBox7.Text.Trim, 0, orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "" _
+            , ToolStripComboBox4.Text, "", "", "", "", "", "", "")
 
-                Insert_record9("daily", mcur8, "0", ComboBox9.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-            , ToolStripComboBox4.Text, , , , , , , , )
+                Insert_record9("daily", mcur8, "0", ComboBox9.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+            , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
 
-                Insert_record9("daily", "0", mcur8, ComboBox10.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, , code_m, new_number, , ToolStripComboBox2.Text.Trim, _
-                      , ToolStripComboBox4.Text, , , , , , , , )
+                Insert_record9("daily", "0", mcur8, ComboBox10.Text, decl, datese, type_fat & " " & new_number, type_fat, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, new_number, "", ToolStripComboBox2.Text.Trim, "" _
+                      , ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
 
             End If

@@ -122,7 +122,7 @@ Partial Public Class Form117
                         name2 = Modify_table(name2)
                         Call get_nannn(TextBox13.Text.Trim)
                         Call insert_record("bond1", Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Val(TextBox15.Text.Trim), 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                        Call insert_record3(name2, Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                        Call insert_record3(name2, Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         Call insert_record5("daily", Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Val(TextBox15.Text.Trim), 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         ProgressBar1.Value = 40
                     ElseIf i = 1 Then
@@ -132,14 +132,14 @@ Partial Public Class Form117
                             name2 = Modify_table(name2)
                             Call get_nannn(ComboBox4.Text.Trim)
                             Call insert_record("bond1", Val(TextBox15.Text.Trim), 0, ComboBox4.Text, bb2, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Val(TextBox15.Text.Trim), 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, Val(TextBox15.Text.Trim), 0, ComboBox4.Text, bb2, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, Val(TextBox15.Text.Trim), 0, ComboBox4.Text, bb2, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", Val(TextBox15.Text.Trim), 0, ComboBox4.Text, bb2, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Val(TextBox15.Text.Trim), 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             name2 = Modify_table(TextBox13.Text.Trim)
                             name2 = Modify_table(name2)
                             name2 = Modify_table(name2)
                             Call get_nannn(TextBox13.Text.Trim)
                             Call insert_record("bond1", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Val(TextBox15.Text.Trim), 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Val(TextBox15.Text.Trim), 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 50
@@ -150,7 +150,7 @@ Partial Public Class Form117
                         Call get_nannn(ComboBox1.Text.Trim)
                         If Val(TextBox8.Text.Trim) > 0 Then
                             Call insert_record("bond1", 0, Val(TextBox8.Text.Trim), ComboBox1.Text.Trim, "رسوم " + bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Val(TextBox8.Text.Trim), Val(TextBox8.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, Val(TextBox8.Text.Trim), ComboBox1.Text.Trim, "رسوم " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox8.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, Val(TextBox8.Text.Trim), ComboBox1.Text.Trim, "رسوم " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox8.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, Val(TextBox8.Text.Trim), ComboBox1.Text.Trim, "رسوم " + bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox8.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 60
@@ -161,7 +161,7 @@ Partial Public Class Form117
                         Call get_nannn(ComboBox2.Text.Trim)
                         If Val(TextBox9.Text.Trim) > 0 Then
                             Call insert_record("bond1", 0, Val(TextBox9.Text.Trim), ComboBox2.Text.Trim, "تأمين " + bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Val(TextBox9.Text.Trim), Val(TextBox9.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, Val(TextBox9.Text.Trim), ComboBox2.Text.Trim, "تأمين " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox9.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, Val(TextBox9.Text.Trim), ComboBox2.Text.Trim, "تأمين " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox9.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, Val(TextBox9.Text.Trim), ComboBox2.Text.Trim, "تأمين " + bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox9.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 70
@@ -172,7 +172,7 @@ Partial Public Class Form117
                         Call get_nannn(ComboBox10.Text.Trim)
                         If Val(TextBox12.Text.Trim) > 0 Then
                             Call insert_record("bond1", 0, Val(TextBox12.Text.Trim), ComboBox10.Text.Trim, "فحص " + bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Val(TextBox12.Text.Trim), Val(TextBox12.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, Val(TextBox12.Text.Trim), ComboBox10.Text.Trim, "فحص " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox12.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, Val(TextBox12.Text.Trim), ComboBox10.Text.Trim, "فحص " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox12.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, Val(TextBox12.Text.Trim), ComboBox10.Text.Trim, "فحص " + bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox12.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 80
@@ -183,7 +183,7 @@ Partial Public Class Form117
                         Call get_nannn(ComboBox3.Text.Trim)
                         If Val(TextBox10.Text.Trim) > 0 Then
                             Call insert_record("bond1", 0, Val(TextBox10.Text.Trim), ComboBox3.Text.Trim, "أتعاب " + bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Val(TextBox10.Text.Trim), Val(TextBox10.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, Val(TextBox10.Text.Trim), ComboBox3.Text.Trim, "أتعاب " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox10.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, Val(TextBox10.Text.Trim), ComboBox3.Text.Trim, "أتعاب " + bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox10.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, Val(TextBox10.Text.Trim), ComboBox3.Text.Trim, "أتعاب " + bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox10.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 90
@@ -197,7 +197,7 @@ Partial Public Class Form117
                         Call get_nannn(DataGridView1.Item(1, yy).Value)
                         If Val(DataGridView1.Item(0, yy).Value) > 0 Then
                             Call insert_record("bond1", 0, DataGridView1.Item(0, yy).Value, DataGridView1.Item(1, yy).Value, DataGridView1.Item(2, yy).Value, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Val(DataGridView1.Item(0, yy).Value), Val(DataGridView1.Item(0, yy).Value), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, DataGridView1.Item(0, yy).Value, DataGridView1.Item(1, yy).Value, DataGridView1.Item(2, yy).Value, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, DataGridView1.Item(0, yy).Value, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, DataGridView1.Item(0, yy).Value, DataGridView1.Item(1, yy).Value, DataGridView1.Item(2, yy).Value, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, DataGridView1.Item(0, yy).Value, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, DataGridView1.Item(0, yy).Value, DataGridView1.Item(1, yy).Value, DataGridView1.Item(2, yy).Value, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, DataGridView1.Item(0, yy).Value, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 95
@@ -208,7 +208,7 @@ Partial Public Class Form117
                             name2 = Modify_table(name2)
                             Call get_nannn(ComboBox11.Text.Trim)
                             Call insert_record("bond1", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Label38.Text, 0, Label38.Text, E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                            Call insert_record3(name2, 0, Label38.Text, ComboBox11.Text, bb3, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Label38.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record3(name2, 0, Label38.Text, ComboBox11.Text, bb3, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Label38.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                             Call insert_record5("daily", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Label38.Text, 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                     End If

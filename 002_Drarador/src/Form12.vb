@@ -354,6 +354,11 @@ Partial Public Class Form12
     Private lode_ComboBox7 As String
     Private lode_ComboBox8 As String
     Private lode_ComboBox9 As String
+    Private dt As DataTable
+    Private xds3 As DataSet
+    Private xds4 As DataSet
+    Private netprofit As Decimal
+    Private conn As SqlConnection
     ''' <summary>
     ''' Declare members are implicitly Shared, so this is called without a form instance. It goes
     ''' straight to user32 and switches the active input keyboard layout, which changes the

@@ -234,7 +234,7 @@ Partial Public Class Form120
 
                 ' Photos are removed using the same taa04 key that Process1_Exited uses to load
                 ' them.
-                Call Delet_record89("drarador_ph01", "taa04", old_num)
+                Call delet_record4("drarador_ph01", "taa04", old_num)
 
                 Call shrink_data(data_base_name)
                 ' A close_lan of 1 or 3 gives the Arabic message and 2 gives the English one. Any

@@ -401,7 +401,7 @@ Partial Public Class Form120
         End Try
     End Function
 
-    Private Sub ButtonX11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX11.Click
 
         Try
             ' Form256 is opened only when a linked number is shown. It reads it from the shared

@@ -33,7 +33,7 @@ Partial Public Class Form123
                 ' des and level1 are form fields that the last tree load also writes. Keep this
                 ' insert after sfraction so the row is saved with the values sfraction leaves in
                 ' them.
-                insert_record("employee", TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, namedd, des, level1, 3, "", "", "", date_d, "", "", "", "", "", "", "", "", "", "", date_d, "", 0, 0, 0, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record("employee", TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, namedd, des, level1, 3, "", "", "", date_d, "", "", "", "", "", "", "", "", "", "", date_d, "", 0, 0, 0, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 ' Runs only when a parent code was entered.
                 If Not TextBox3.Text.Trim = "" Then update_record3("employee", 2, TextBox3.Text.Trim)
                 ' The record is already saved at this point. If new_id fails, the old code stays

@@ -239,7 +239,7 @@ Partial Public Class Form130
                 data_row14 = data_set14.Tables(0).Rows(fg)
 
                 Call insert_record003("drarador30", data_row14.Item("taa05"), data_row14.Item("taa01"), data_row14.Item("taa02"), data_row14.Item("taa03"), data_row14.Item("taa04"), data_row14.Item("taa06"),
-                                 new_number, ComboBox5.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                                 new_number, ComboBox5.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             Next
 

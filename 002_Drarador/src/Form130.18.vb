@@ -283,7 +283,7 @@ Partial Public Class Form130
 
             For i As Integer = 0 To kk14
                 data_row14 = data_set14.Tables(0).Rows(i)
-                insert_record003("drarador30", data_row14("taa05"), data_row14("taa01"), data_row14("taa02"), data_row14("taa03"), data_row14("taa04"), data_row14("taa06"), now_number_bill, ComboBox5.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record003("drarador30", data_row14("taa05"), data_row14("taa01"), data_row14("taa02"), data_row14("taa03"), data_row14("taa04"), data_row14("taa06"), now_number_bill, ComboBox5.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             Next
 
 

@@ -403,7 +403,7 @@ Partial Public Class Form138
                              "", "", "", "", "", "", "", "", "", "",
                              "", "", "", "", "", "", "", "", "", "",
                              "", "", "", "", "", "", "", "", "", "",
-                             "", "", "", "", "", "", "", "")
+                             "", "", "", "")
                 Else
                     ' With no usable header row, only tarkhname, the title and the five list
                     ' columns are filled in.
@@ -424,7 +424,7 @@ Partial Public Class Form138
                              "", "", "", "", "", "", "", "", "", "",
                              "", "", "", "", "", "", "", "", "", "",
                              "", "", "", "", "", "", "", "", "", "",
-                             "", "", "", "", "", "", "", "")
+                             "", "", "", "")
 
                 End If
             Next

@@ -10,6 +10,7 @@ Partial Public Class Form15
     Dim data_row5 As DataRow
     Dim acoex As Integer
     Dim matex As Integer
+    Dim matexe As String
 
     Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
     Friend WithEvents Label21 As System.Windows.Forms.Label

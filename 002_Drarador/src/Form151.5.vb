@@ -386,4 +386,94 @@ Partial Public Class Form151
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Sets the service label Label35, which is saved in taa27, as Form211 does: a phone or internet
+    ''' service is free; otherwise an open contract (Label19) makes it free and an ended one paid.
+    ''' With no contract shown, the label keeps its text.
+    ''' </summary>
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
+        If ComboBox4.Text = "هاتف" Then
+            Label35.Text = "خدمة مجانية"
+            Label35.ForeColor = System.Drawing.Color.DarkGreen
+            Exit Sub
+        ElseIf ComboBox4.Text = "انترنيت" Then
+            Label35.Text = "خدمة مجانية"
+            Label35.ForeColor = System.Drawing.Color.DarkGreen
+            Exit Sub
+        ElseIf Label19.Text = "عقد مفتوح" Then
+            Label35.Text = "خدمة مجانية"
+            Label35.ForeColor = System.Drawing.Color.DarkGreen
+            Exit Sub
+        ElseIf Label19.Text = "عقد منتهي" Then
+            Label35.Text = "خدمة ماجورة"
+            Label35.ForeColor = System.Drawing.Color.Red
+            Exit Sub
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens call t1 from libraa03 into the card, column for column as saave writes it, and puts the
+    ''' form in edit mode (boi "o"); case_open comes back from taa23. A number with no row leaves
+    ''' the new card that Load has just set up.
+    ''' </summary>
+    Sub lod_card(ByVal t1 As Integer)
+        Try
+            strSQL3 = "select * from libraa03 where taa01 = @taa01 "
+            data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@taa01", CStr(t1))
+            data_set3 = New DataSet
+            data_adapter3.Fill(data_set3)
+            kk3 = data_set3.Tables(0).Rows.Count - 1
+            If kk3 >= 0 Then
+                data_row3 = data_set3.Tables(0).Rows(kk3)
+                boi = "o"
+                ToolStripTextBox1.Text = Val(data_row3.Item("taa01"))
+                bba = ToolStripTextBox1.Text
+                ToolStripLabel4.Text = data_row3.Item("taa03")
+                ToolStripLabel5.Visible = False
+                DateTimePicker1.Text = data_row3.Item("taa02")
+                DateTimePicker2.Text = data_row3.Item("taa05")
+                dooo1 = "1"
+                TextBox1.Text = data_row3.Item("taa04")
+                dooo1 = "1"
+                TextBox2.Text = data_row3.Item("taa06")
+                TextBox7.Text = data_row3.Item("taa07")
+                ComboBox1.Text = data_row3.Item("taa08")
+                TextBox6.Text = data_row3.Item("taa09")
+                TextBox3.Text = data_row3.Item("taa10")
+                Label1.Text = data_row3.Item("taa11")
+                Label16.Text = data_row3.Item("taa12")
+                Label9.Text = data_row3.Item("taa13")
+                Label21.Text = data_row3.Item("taa14")
+                Label15.Text = data_row3.Item("taa15")
+                Label19.Text = data_row3.Item("taa16")
+                If data_row3.Item("taa16") = "عقد مفتوح" Then
+                    Label19.ForeColor = Color.DarkGreen
+                    Label15.ForeColor = Color.DarkGreen
+                ElseIf data_row3.Item("taa16") = "عقد منتهي" Then
+                    Label19.ForeColor = Color.Red
+                    Label15.ForeColor = Color.Red
+                End If
+                Label37.Text = data_row3.Item("taa17")
+                ComboBox2.Text = data_row3.Item("taa18")
+                ComboBox3.Text = data_row3.Item("taa22")
+                case_open = Val(data_row3.Item("taa23"))
+                Label29.Text = data_row3.Item("taa24")
+                Label34.Text = data_row3.Item("taa25")
+                Label32.Text = data_row3.Item("taa26")
+                Label38.Text = data_row3.Item("taa28")
+                ComboBox4.Text = data_row3.Item("taa29")
+                ' Set after ComboBox4, whose change handler would otherwise recompute it.
+                Label35.Text = data_row3.Item("taa27")
+                If Label35.Text = "خدمة مجانية" Then
+                    Label35.ForeColor = Color.DarkGreen
+                Else
+                    Label35.ForeColor = Color.Red
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4212")
+        End Try
+    End Sub
+
 End Class

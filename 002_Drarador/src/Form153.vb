@@ -64,6 +64,7 @@ Partial Public Class Form153
     Dim i_n2 As String
     Dim i_n3 As String
     Dim mtgg2 As String
+    Dim io As Integer
 
     ''' <summary>
     ''' Every WithEvents field stays Nothing until InitializeComponent assigns it, and Handles

@@ -29,6 +29,7 @@ Partial Public Class Form16
     Dim data_row20 As DataRow
     Dim strSQL20 As String
     Dim query20 As String
+    Dim query4 As String
     Dim kk20 As Integer
     Dim i As Integer
     Dim selcon1 As String

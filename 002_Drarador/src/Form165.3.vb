@@ -307,4 +307,106 @@ Partial Public Class Form165
         End Try
     End Sub
 
+    ' ---- Routines this report lacked; Form189, the detailed sales journal, holds the print ones. ----
+
+    Dim cr12, cr14 As Integer
+
+    ''' <summary>
+    ''' cr12 becomes the index of the last filled row of DataGridView2 (the first tab's grid), or -1;
+    ''' the count is lap_datagridveiw1's.
+    ''' </summary>
+    Sub lap_datagridveiw2()
+        Try
+            cr12 = -1
+            For gg As Integer = 0 To 10000000
+                If CStr(DataGridView2.Rows(gg).Cells(0).Value) = "" Then Exit For
+                cr12 = cr12 + 1
+            Next gg
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' cr14 becomes the index of the last filled row of DataGridView1 (the second tab's grid), or
+    ''' -1; the same count.
+    ''' </summary>
+    Sub lap_datagridveiw1_1()
+        Try
+            cr14 = -1
+            For gg As Integer = 0 To 10000000
+                If CStr(DataGridView1.Rows(gg).Cells(0).Value) = "" Then Exit For
+                cr14 = cr14 + 1
+            Next gg
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Puts the logo stored for report r_photo (hamzaph) into hamzaphp, where the report reads it;
+    ''' as in Form189, holding the image in a variable since this form has no picture box.
+    ''' </summary>
+    Sub r_print_photo(ByVal r_photo As String)
+        Try
+            Dim tmptable As New DataSet
+            Dim img As Image
+            ' The table is emptied first, so after a successful insert it holds only the one image
+            ' for this report.
+            Call delet_hamzaphp("hamzaphp")
+            Dim strSQL As String = "select * from hamzaph where txt = @txt "
+            Dim da As New SqlDataAdapter(strSQL, CSUD)
+            da.SelectCommand.Parameters.AddWithValue("@txt", If(r_photo, ""))
+            tmptable = New DataSet
+            Call da.Fill(tmptable)
+            Dim col_count As Integer = tmptable.Tables(0).Rows.Count - 1
+            ' A stored image is used only when exactly one hamzaph row matches. With zero or
+            ' several matches, the file pp1 & "wph.jpg" is loaded instead.
+            If col_count = 0 Then
+                Dim mybytes As Byte() = DirectCast(tmptable.Tables(0).Rows(col_count)("photo"), Byte())
+                Dim mystream As New IO.MemoryStream(mybytes)
+                img = Image.FromStream(mystream)
+            Else
+                img = Image.FromFile(pp1 & "wph.jpg")
+            End If
+            Dim stream As New IO.MemoryStream()
+            ' Saving with the image's own RawFormat keeps the stored bytes in the same encoding as
+            ' the source.
+            img.Save(stream, img.RawFormat)
+            Dim Bytes() As Byte = stream.GetBuffer()
+            stream.Close()
+            Dim conn As New SqlConnection(CSUD)
+            Dim cmd As New SqlCommand
+
+            Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
+            Dim comm As New SqlCommand(sql, conn)
+            comm.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = Bytes
+            conn.Open()
+            comm.ExecuteNonQuery()
+            conn.Close()
+
+        Catch ex As Exception
+            ' Any failure here is only shown in a message box, and the caller still opens the
+            ' report.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1069")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' As in Form189.
+    ''' </summary>
+    Sub delet_hamzaphp(ByVal table_name As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        oCmd.Connection.Open()
+
+        ' With no WHERE clause, every row in the table is removed.
+        Dim strQuery As String = "delete from " & table_name
+        Dim ocmmd As New SqlCommand(strQuery, oCmd.Connection())
+        Try
+            ocmmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4620")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
 End Class

@@ -80,6 +80,8 @@ Partial Public Class Form168
     Dim kk2, kk1, taab, bba As Integer
     Dim boi As String
     Dim serr As Integer
+    Dim dtt1, dtt4, rte2, rte3, rte4, save_d, save_t, rch1, rbh1 As String
+    Dim item As ListViewItem
     Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
         Me.Close()
     End Sub

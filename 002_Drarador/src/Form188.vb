@@ -811,8 +811,7 @@ Public Class Form188
         "", "", "", "", "", "", "", "", "", "",
         "", "", "", "", "", "", "", "", "", "",
         "", "", "", "", "", "", "", "", "", "",
-        "", "", "", "", "", "", "", "", "", ""
-        )
+        "", "", "", "", "", "")
                 Else
                     ' The arguments are positional. Both calls must keep tarkhname in slot 40 and
                     ' the grid columns in the same order, or the report fields shift.
@@ -854,8 +853,7 @@ Public Class Form188
         "", "", "", "", "", "", "", "", "", "",
         "", "", "", "", "", "", "", "", "", "",
         "", "", "", "", "", "", "", "", "", "",
-        "", "", "", "", "", "", "", "", "", ""
-        )
+        "", "", "", "", "", "")
                 End If
             Next
             ' The picture row and lode_rep are both set before Form76 is created and shown.

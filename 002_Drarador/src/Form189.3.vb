@@ -342,4 +342,66 @@ Partial Public Class Form189
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1069")
         End Try
     End Sub
+
+
+    ''' <summary>
+    ''' Sets the report up as Form165, the total sales journal, does: colours and company name,
+    ''' today's dates, the branch list (ComboBox2, "عرض الكل" for all, locked to uc172 when the
+    ''' user is bound to one) and the warehouse list (ComboBox1, "كل المستودعات" for all, locked
+    ''' to uc135).
+    ''' </summary>
+    Private Sub Form189_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ToolStrip1.Renderer = New System.Windows.Forms.ToolStripProfessionalRenderer(mnuColoring)
+            Me.ToolStripLabel1.Text = comp_name
+            Me.DateTimePicker1.Value = Now
+            Me.DateTimePicker2.Value = Now
+            Me.ComboBox2.Items.Clear()
+            strSQL1 = "select * from drarador026 "
+            data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
+            data_set1 = New DataSet()
+            data_adapter1.Fill(data_set1)
+            kk1 = data_set1.Tables(0).Rows.Count - 1
+            For i = 0 To kk1
+                data_row1 = data_set1.Tables(0).Rows(i)
+                If i = 0 Then
+                    Me.ComboBox2.Items.Add("عرض الكل")
+                End If
+                If close_lan = "1" Or close_lan = "3" Then
+                    Me.ComboBox2.Items.Add(data_row1("taa01"))
+                ElseIf close_lan = "2" Then
+                    Me.ComboBox2.Items.Add(data_row1("taa02"))
+                End If
+            Next
+            If uc172 = "عرض الكل" Or uc172 = "" Then
+                Me.ComboBox2.Text = "عرض الكل"
+                Me.ComboBox2.Enabled = True
+            Else
+                Me.ComboBox2.Text = uc172
+                Me.ComboBox2.Enabled = False
+            End If
+            Me.ComboBox1.Items.Clear()
+            strSQL1 = "select * from stores1 order by sdef asc"
+            data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
+            data_set1 = New DataSet()
+            data_adapter1.Fill(data_set1)
+            kk1 = data_set1.Tables(0).Rows.Count - 1
+            For i = 0 To kk1
+                data_row1 = data_set1.Tables(0).Rows(i)
+                If i = 0 Then
+                    Me.ComboBox1.Items.Add("كل المستودعات")
+                End If
+                Me.ComboBox1.Items.Add(data_row1("sname"))
+            Next
+            If uc135 = "كل المستودعات" Or uc135 = "1" Or uc135 = "" Then
+                Me.ComboBox1.Text = "كل المستودعات"
+                Me.ComboBox1.Enabled = True
+            Else
+                Me.ComboBox1.Text = uc135
+                Me.ComboBox1.Enabled = False
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4145")
+        End Try
+    End Sub
 End Class

@@ -34,6 +34,11 @@ Partial Public Class Form20
     Dim c As Decimal
     Dim d As Decimal
     Dim dooo_20 As Integer
+    Dim nu, na, level, level1, len, da As Integer
+    Dim num, pr, com, en, fi, em1, em2, des, fffra, adate, car As String
+    Dim ph1, ph2, ph3, ph4, ph5, ph6, ph7, ph8, ph9 As String
+    Dim data_table As DataTable
+    Dim sql_connection As SqlConnection
 
     Private Sub Label34_Click(sender As Object, e As EventArgs) Handles Label34.Click
         Try

@@ -336,4 +336,127 @@ Partial Public Class Form205
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Process1_Exited(sender, e)
     End Sub
+
+    ' ---- Handlers this report lacked, each from the sibling report named in its summary. ----
+
+    ''' <summary>
+    ''' Start of the fiscal year; as in Form215.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        DateTimePicker1.Value = ffdate
+    End Sub
+
+    ''' <summary>
+    ''' One day back; as in Form215.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        ' Moves the start one day back and collapses the range to that single day.
+        DateTimePicker1.Value = DateTimePicker1.Value.AddDays(-1)
+        DateTimePicker2.Value = DateTimePicker1.Value
+    End Sub
+
+    ''' <summary>
+    ''' One day on; as in Form215.
+    ''' </summary>
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        ' Moves the start one day forward and collapses the range to that single day.
+        DateTimePicker1.Value = DateTimePicker1.Value.AddDays(1)
+        DateTimePicker2.Value = DateTimePicker1.Value
+    End Sub
+
+    ''' <summary>
+    ''' Up to now; as in Form215.
+    ''' </summary>
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        ' Sets the end to the current date and time of day.
+        DateTimePicker2.Value = Now
+    End Sub
+
+    ''' <summary>
+    ''' Renumbers and recolours the rows after a sort; as in Form215.
+    ''' </summary>
+    Private Sub DataGridView1_Sorted(sender As Object, e As EventArgs) Handles DataGridView1.Sorted
+        coloring_rows_DataGridView(DataGridView1)
+        AutoNumberDataGridRows(DataGridView1)
+    End Sub
+
+    ''' <summary>
+    ''' A double-click opens the item movement of the row, as the context menu's item does.
+    ''' </summary>
+    Private Sub DataGridView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseDoubleClick
+        ToolStripMenuItem20_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the item of the clicked row (code in Column2, name in Column3, as material_profit
+    ''' writes them) for the item-movement menu, as Form189 keeps its row's values.
+    ''' </summary>
+    Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseUp
+        If DataGridView1.Rows.Count >= -1 Then
+            Try
+                Dim rowIndex As Integer = DataGridView1.CurrentRow.Index.ToString()
+                i_kode = DataGridView1.Rows(rowIndex).Cells("Column2").Value
+                i_name = DataGridView1.Rows(rowIndex).Cells("Column3").Value
+            Catch ex As Exception
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lists every item group in ListBox1, the group box's list, as Label7 lists the items.
+    ''' </summary>
+    Private Sub Label8_Click(sender As Object, e As EventArgs) Handles Label8.Click
+        Try
+            ListBox1.Items.Clear()
+            strSQL2 = "select * from treetable1 where mchek = '0' order by mcom asc"
+            data_adapter2 = New SqlClient.SqlDataAdapter(strSQL2, CSUD)
+            data_set2 = New DataSet
+            data_adapter2.Fill(data_set2)
+            kk2 = data_set2.Tables(0).Rows.Count - 1
+            For i = 0 To kk2
+                data_row2 = data_set2.Tables(0).Rows(i)
+                ListBox1.Items.Add(data_row2.Item("mcom"))
+            Next
+            ListBox1.Visible = True
+            ListBox1.BringToFront()
+            ListBox1.Focus()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4256")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The filter choices (RadioButton4 warehouse, 5 branch, 6 account, 7 agent, 8 none, 9 user)
+    ''' are read when the report is requested; a change does nothing by itself, as in Form116.
+    ''' </summary>
+    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
+
+    End Sub
+
+    Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton5.CheckedChanged
+
+    End Sub
+
+    Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged
+
+    End Sub
+
+    Private Sub RadioButton7_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.CheckedChanged
+
+    End Sub
+
+    Private Sub RadioButton8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton8.CheckedChanged
+
+    End Sub
+
+    Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton9.CheckedChanged
+
+    End Sub
+
+    ''' <summary>
+    ''' Picking in the item list does nothing until the double-click takes it, as in Form35.
+    ''' </summary>
+    Private Sub ListView2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
+
+    End Sub
 End Class

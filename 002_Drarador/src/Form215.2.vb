@@ -398,4 +398,12 @@ Partial Public Class Form215
             Exit Sub
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A click on a cell's content does nothing here; rows open on a double-click. The report
+    ''' siblings (Form113, Form116, Form205) leave this event the same way.
+    ''' </summary>
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+
+    End Sub
 End Class

@@ -323,7 +323,7 @@ Partial Public Class Form217
                                 DataGridView1.Rows(s10).Cells("Column4").Value, DataGridView1.Rows(s10).Cells("Column3").Value, DataGridView1.Rows(s10).Cells("Column15").Value, _
                                 DataGridView1.Rows(s10).Cells("Column2").Value, DataGridView1.Rows(s10).Cells("Column1").Value, "", "", "", "", "", "", "", "", "", "", _
                                  "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
-                                 "", "", "", "")
+                                 "", "", "", "", "", "", "", "", "", "")
                 Else
                     Call Insert_record_caltevik("caltevik", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
                                 tarkhname, bas677, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", sih, dateh, _
@@ -331,7 +331,7 @@ Partial Public Class Form217
                                 DataGridView1.Rows(s10).Cells("Column4").Value, DataGridView1.Rows(s10).Cells("Column3").Value, DataGridView1.Rows(s10).Cells("Column15").Value, _
                                 DataGridView1.Rows(s10).Cells("Column2").Value, DataGridView1.Rows(s10).Cells("Column1").Value, "", "", "", "", "", "", "", "", "", "", _
                                  "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", _
-                                 "", "", "", "")
+                                 "", "", "", "", "", "", "", "", "", "")
                 End If
 
             Next

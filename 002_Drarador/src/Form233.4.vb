@@ -136,7 +136,7 @@ Partial Public Class Form233
                                  "", "", "", "", "", "", "", "", "", "", "",
                                  "", "", "", "", "", "", "", "", "", "", "", "",
                                  "", "", "", "", "", "", "", "", "", "", "", "", "",
-                                 "", "", "", "", "", "", "", "", "", "", "", "", "")
+                                 "", "", "", "", "", "", "", "")
                 Else
                     ' Without a single template row, all fifty header fields are blank except
                     ' tarkhname at position 40. Captions, dates, grid cells and labels are still
@@ -177,7 +177,7 @@ Partial Public Class Form233
                                  "", "", "", "", "", "", "", "", "", "", "", "", "",
                                  "", "", "", "", "", "", "", "", "", "", "", "", "",
                                  "", "", "", "", "", "", "", "", "", "", "", "", "",
-                                 "", "", "", "", "", "", "", "", "", "", "", "", "")
+                                 "", "", "", "", "", "", "", "")
                 End If
             Next
 

@@ -45,7 +45,7 @@ Partial Public Class Form3
 
             GroupBox6.Visible = False
             ' This string date goes into the bond1, ledger and daily rows.
-            date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+            date1 = Strings.Format(DateTimePicker1.Value, "yyyy/MM/dd")
             ' Only the last grid row is dropped when its account cell is empty. Every loop below
             ' runs from 0 to lin.
             If Me.DataGrid1.Item(lin, 2).ToString = "" Then lin = lin - 1
@@ -89,12 +89,12 @@ Partial Public Class Form3
                 d = d + Me.DataGrid1.Item(i, 1)
 
             Next i
-            Me.Label9.Text = Format(c, "###,###")
-            Me.Label10.Text = Format(d, "###,###")
-            If (c - d) > 0 Then Me.Label11.Text = Format(c - d, "###,###")
+            Me.Label9.Text = Strings.Format(c, "###,###")
+            Me.Label10.Text = Strings.Format(d, "###,###")
+            If (c - d) > 0 Then Me.Label11.Text = Strings.Format(c - d, "###,###")
             ' A credit excess keeps its minus sign here. For example, c - d = -1500 shows
             ' "-1,500".
-            If (c - d) < 0 Then Me.Label12.Text = Format(c - d, "###,###")
+            If (c - d) < 0 Then Me.Label12.Text = Strings.Format(c - d, "###,###")
             ' The "###,###" pattern turns zero into an empty string, so the labels are set to
             ' "00.00" explicitly.
             If (c - d) = 0 Then

@@ -11,10 +11,10 @@ Partial Public Class Form37
         Try
             ' If any of the four boxes is blank or not numeric, this throws and the empty Catch
             ' leaves every output unchanged.
-            Dim ent100 As New Decimal(Me.TextBox22.Text.Trim)
-            Dim ent50 As New Decimal(Me.TextBox25.Text.Trim)
-            Dim ent20 As New Decimal(Me.TextBox27.Text.Trim)
-            Dim ent10 As New Decimal(Me.TextBox29.Text.Trim)
+            Dim ent100 As Decimal = CDec(Me.TextBox22.Text.Trim)
+            Dim ent50 As Decimal = CDec(Me.TextBox25.Text.Trim)
+            Dim ent20 As Decimal = CDec(Me.TextBox27.Text.Trim)
+            Dim ent10 As Decimal = CDec(Me.TextBox29.Text.Trim)
             Dim total As Decimal = ent100 + ent50 + ent20 + ent10
             Me.Label91.Text = total
             ' Label91 must be set first because this reads it back. Example: total 170 and Label13
@@ -29,10 +29,10 @@ Partial Public Class Form37
 
     Private Sub TextBox29_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox29.TextChanged
         Try
-            Dim ent100 As New Decimal(Me.TextBox22.Text.Trim)
-            Dim ent50 As New Decimal(Me.TextBox25.Text.Trim)
-            Dim ent20 As New Decimal(Me.TextBox27.Text.Trim)
-            Dim ent10 As New Decimal(Me.TextBox29.Text.Trim)
+            Dim ent100 As Decimal = CDec(Me.TextBox22.Text.Trim)
+            Dim ent50 As Decimal = CDec(Me.TextBox25.Text.Trim)
+            Dim ent20 As Decimal = CDec(Me.TextBox27.Text.Trim)
+            Dim ent10 As Decimal = CDec(Me.TextBox29.Text.Trim)
             Dim total As Decimal = ent100 + ent50 + ent20 + ent10
             Me.Label91.Text = total
             Me.Label92.Text = Val(Me.Label91.Text) - Val(CDbl(Label13.Text))

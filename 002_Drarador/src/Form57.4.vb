@@ -277,8 +277,8 @@ Partial Public Class Form57
                 ' ProgressBar1.Value must lie within the bar's Minimum..Maximum, or the assignment
                 ' throws and ends the copy at this row.
                 ProgressBar1.Value = ppr
-                ' Column 0 of each row is not passed. Items 1 to 39 go in order, so the result set
-                ' needs at least 40 columns, and their order under select * must match
+                ' Column 0 of each row is not passed. Items 1 to 35 go in order, the 35 columns
+                ' that the budget vouchers write into bond6, and their order under select * must match
                 ' insert_record7's parameters. Adding or reordering a column in bond6 shifts every
                 ' value after it.
                 Call insert_record7("bond6", data_row22.Item(1), data_row22.Item(2), data_row22.Item(3), data_row22.Item(4),
@@ -289,8 +289,7 @@ Partial Public Class Form57
                                      data_row22.Item(21), data_row22.Item(22), data_row22.Item(23), data_row22.Item(24),
                                     data_row22.Item(25), data_row22.Item(26), data_row22.Item(27), data_row22.Item(28),
                                     data_row22.Item(29), data_row22.Item(30), data_row22.Item(31), data_row22.Item(32),
-                                    data_row22.Item(33), data_row22.Item(34), data_row22.Item(35), data_row22.Item(36),
-                                    data_row22.Item(37), data_row22.Item(38), data_row22.Item(39))
+                                    data_row22.Item(33), data_row22.Item(34), data_row22.Item(35))
             Next
 
             ' Reached only when every row was passed on. After an exception the bar keeps its last

@@ -76,6 +76,12 @@ Partial Public Class Form80
     Public Item As New ListViewItem
 
     Public up_inv_80 As Integer = 0
+    Dim new_number As Integer
+    Dim lastID As Integer
+    Dim iss As Integer
+    Dim gm_center As String
+    Dim bd As Decimal
+    Dim bc As Decimal
 
 
 End Class

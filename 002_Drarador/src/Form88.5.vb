@@ -828,9 +828,6 @@ Partial Public Class Form88
                         "",   '"افريقيا",
                         "",
                         "",
-                        "",
-                        "",
-                        "",
                         ""
                         )
                 MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")

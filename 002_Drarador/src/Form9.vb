@@ -182,6 +182,7 @@ Partial Public Class Form9
     Dim x, y As Integer
     Dim dd As String
     Dim acount As String
+    Dim sdeb, sver As Decimal
     ''' <summary>
     ''' This is a platform call into user32 that switches the active input keyboard layout. Auto
     ''' lets the runtime choose the character set for the call. Any change to these parameter types

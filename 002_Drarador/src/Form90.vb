@@ -274,6 +274,11 @@ Partial Public Class Form90
     Dim name1 As String
     Dim name2 As String
     Dim old_name As String
+    Dim len2 As Integer
+    Dim r1_n1 As String
+    Dim r1_n2 As String
+    Dim snnb1 As String = "سند"
+    Dim snnb3 As String = "سند قبض"
 
 
 #Region " ژنراتور ترتیب فاکتور - قبض ارسالی"

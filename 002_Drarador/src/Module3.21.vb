@@ -100,6 +100,14 @@ Partial Module Module3
         End Try
     End Sub
 #Region "record_functions"
+    '--------------------------------------hek_on1------------------------
+    ''' <summary>
+    ''' Sets CSAD, the connection hek_on opens for the libra* tables that Form81 reads and writes.
+    ''' They are on the remote data server that TXT_T names, as CSLSD reaches it.
+    ''' </summary>
+    Sub hek_on1()
+        CSAD = "Data Source=" & TXT_T & ";Integrated Security=SSPI;Initial Catalog= 'A10001@SData01';;connect timeout = 60"
+    End Sub
     '--------------------------------------hek_on------------------------
     Sub hek_on()
         Try

@@ -23,7 +23,7 @@ Partial Module Module3
                 data_row13 = data_set13.Tables(0).Rows(i13)
                 ' Each row's own serial is passed as the key and its own price as the value for
                 ' bill69. Rows are handled one call at a time.
-                update_record11("bill2", "serial", data_row13.Item("serial"), "bill69", data_row13.Item("price"))
+                update_record16("bill2", "serial", data_row13.Item("serial"), "bill69", data_row13.Item("price"))
             Next
             ' Every call in this run passes the same type string, varchar(1000). In SQL Server
             ' that is non-Unicode text of up to 1000 bytes per value. The column list has no gaps

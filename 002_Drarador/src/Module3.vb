@@ -103,6 +103,8 @@ Partial Module Module3
     Public drf005 As String = "libraf005"
     Public oCmd_CSAD As SqlCommand
     Public status As String
+    Public HOME_PATH1() As String
+    Public POS_NUMBER1() As String
 
     Public Function fix_table_basics(ByVal t_name As String, ByVal t_ver As String)
         ' name1 is kept at module level because fix_bisc1 rebuilds name1 too and depends on this

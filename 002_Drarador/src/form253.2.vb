@@ -35,7 +35,7 @@ Partial Public Class form253
     ''' The button stays disabled for the whole run. The run is synchronous on the UI thread, so the
     ''' button cannot be started twice.
     ''' </summary>
-    Private Sub ButtonX1_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
         ButtonX1.Enabled = False
         Process7_Exited(sender, e)
         GroupPanel1.Visible = False

@@ -1,0 +1,79 @@
+Imports System.Data.SqlClient
+
+Partial Public Class Form146
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Fills the lists of ComboBox4 (accounts, cchek 0 or 1), ComboBox3 (currencies), ComboBox2 and
+    ''' ComboBox1 (stores) and ComboBox19 (cost centres), as the invoice screens (Form130, Form148)
+    ''' fill theirs.
+    ''' </summary>
+    Public Sub lod_c4_3_2_19_1()
+        Try
+            Dim ds As DataSet
+            ComboBox4.Items.Clear()
+            ds = New DataSet
+            Dim da4 As New SqlDataAdapter("select * from treetable where cchek = 0 or cchek = 1 order by fraction asc", CSUD)
+            da4.Fill(ds)
+            For Each r As DataRow In ds.Tables(0).Rows
+                ComboBox4.Items.Add(r("acom"))
+            Next
+            ComboBox3.Items.Clear()
+            ds = New DataSet
+            Dim da3 As New SqlDataAdapter("select * from currency ", CSUD)
+            da3.Fill(ds)
+            For Each r As DataRow In ds.Tables(0).Rows
+                ComboBox3.Items.Add(r("cname"))
+            Next
+            ComboBox2.Items.Clear()
+            ComboBox1.Items.Clear()
+            ds = New DataSet
+            Dim da2 As New SqlDataAdapter("select * from stores1 order by sdef asc", CSUD)
+            da2.Fill(ds)
+            For Each r As DataRow In ds.Tables(0).Rows
+                ComboBox2.Items.Add(r("sname"))
+                ComboBox1.Items.Add(r("sname"))
+            Next
+            ComboBox19.Items.Clear()
+            ds = New DataSet
+            Dim da19 As New SqlDataAdapter("select * from mklfa where mklfa8 =1 order by mklfa2 asc", CSUD)
+            da19.Fill(ds)
+            For ii As Integer = 0 To ds.Tables(0).Rows.Count - 1
+                If ii = 0 Then
+                    ComboBox19.Items.Add("")
+                End If
+                ComboBox19.Items.Add(ds.Tables(0).Rows(ii)("mklfa2"))
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2515")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Empties the order grid before an order is shown; the loaders add the rows they need.
+    ''' </summary>
+    Sub cler_datagrid()
+        DataGridView1.Rows.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Sets column t1 to t2 on the rows whose t3 equals t4 and t5 equals t6.
+    ''' </summary>
+    Public Sub update_mn(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim strSQL As String = "update " & table_name & " set " & t1 & " = @t2 where " & t3 & " = @t4 and " & t5 & " = @t6"
+        Dim cmd As New SqlCommand(strSQL, oCmd.Connection)
+        cmd.Parameters.AddWithValue("@t2", If(t2, ""))
+        cmd.Parameters.AddWithValue("@t4", If(t4, ""))
+        cmd.Parameters.AddWithValue("@t6", If(t6, ""))
+        Try
+            oCmd.Connection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4175")
+        Finally
+            oCmd.Connection.Close()
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,25 @@
+Partial Public Class Form227
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Counts the filled rows of DataGridView1 into cr11 (-1 when none), as the account
+    ''' statement screens do before they print.
+    ''' </summary>
+    Public Sub lap_datagridveiw1()
+
+        Try
+
+            cr11 = -1
+            For X = 0 To 1000000000
+                If DataGridView1.Rows(X).Cells(0).Value = "" Then
+                    Exit For
+                Else
+
+                    cr11 = cr11 + 1
+                End If
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+End Class

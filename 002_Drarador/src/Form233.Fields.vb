@@ -1,0 +1,3 @@
+Partial Public Class Form233
+    Dim repname As String
+End Class
