@@ -175,7 +175,7 @@ Partial Public Class Form103
             ' invoice rows.
             Delet_record11("plist")
             '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-            For n1 = 0 To cr11 Step 1
+            For n1 As Integer = 0 To cr11 Step 1
                 ' Empty and null product cells compare equal to "" and are skipped.
                 If DataGridView1.Rows(n1).Cells("Column2").Value <> "" Then
                     query3 = "select * from treetable1 where mnumber = @mnumber "

@@ -99,7 +99,7 @@ Partial Public Class Form241
                 Me.Cursor = Cursors.WaitCursor
                 ' The log row is written before any delete, so the action is recorded even if a
                 ' later delete throws.
-                Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "فواتير مرتجع المشتريات", "Purchases Returns Invoice", reselw, rsbar, now_number_bill115, Drarador_PC_Name, Drarador_IP_Address, tarkhname)
+                Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "فواتير مرتجع المشتريات", "Purchases Returns Invoice", reselw, rsbar, now_number_bill115, Drarador_PC_Name, Drarador_IP_Address, tarkhname, "", "", "", "", "", "", "", "", "", "")
                 strSQL89 = "select * from bill4 where bnumber = @bnumber "
                 data_adapter89 = New SqlClient.SqlDataAdapter(strSQL89, CSUD)
                 data_adapter89.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(now_number_bill115))
