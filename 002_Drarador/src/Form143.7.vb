@@ -29,7 +29,7 @@ Partial Public Class Form143
             ' gives -1 for none, 0 for one, and more than 0 for several. For example, three
             ' checked items leave aa = 2.
             Dim aa As Integer = -1
-            For d = 0 To ListView1.Items.Count - 1
+            For d As Integer = 0 To ListView1.Items.Count - 1
                 If ListView1.Items(d).Checked Then
                     aa = aa + 1
                 End If
@@ -181,13 +181,13 @@ Partial Public Class Form143
                 ' Unchecking every item keeps the same products from being added again on the
                 ' next confirm.
                 mow_data1_row = mow_data1_row + 1
-                For d = 0 To ListView1.Items.Count - 1
+                For d As Integer = 0 To ListView1.Items.Count - 1
                     ListView1.Items(d).Checked = False
                 Next
             ElseIf aa = 0 Then
                 ' Exactly one item is checked. The loop finds it and fills the current row
                 ' with the same steps as the selection path.
-                For d = 0 To ListView1.Items.Count - 1
+                For d As Integer = 0 To ListView1.Items.Count - 1
 
                     If ListView1.Items(d).Checked Then
                         Dim user As DataGridViewComboBoxCell = DataGridView1.Rows(mow_data1_row).Cells("Column4")
@@ -279,14 +279,14 @@ Partial Public Class Form143
 
                 ' The pointer advances one row, the same as after a selection.
                 mow_data1_row = mow_data1_row + 1
-                For d = 0 To ListView1.Items.Count - 1
+                For d As Integer = 0 To ListView1.Items.Count - 1
                     ListView1.Items(d).Checked = False
                 Next
             ElseIf aa > 0 Then
                 ' Several items are checked. This branch is taken when mow_data1_row minus
                 ' lap1 equals cr11.
                 If (mow_data1_row - lap1) = cr11 Then
-                    For d = 0 To ListView1.Items.Count - 1
+                    For d As Integer = 0 To ListView1.Items.Count - 1
                         If ListView1.Items(d).Checked Then
                             ' The first checked item fills the current row, and halh = 1 marks
                             ' that as done. Every later item moves the pointer down one row
@@ -433,7 +433,7 @@ Partial Public Class Form143
                     ' The multi-check case when mow_data1_row minus lap1 differs from cr11.
                     ' The first checked item again fills the current row, and the later items
                     ' move the pointer before filling.
-                    For d = 0 To ListView1.Items.Count - 1
+                    For d As Integer = 0 To ListView1.Items.Count - 1
 
                         If ListView1.Items(d).Checked Then
                             If halh = 0 Then
@@ -607,7 +607,7 @@ Partial Public Class Form143
                 ' The pointer moves past the last row filled, so the next lookup starts on a
                 ' fresh row.
                 mow_data1_row = mow_data1_row + 1
-                For d = 0 To ListView1.Items.Count - 1
+                For d As Integer = 0 To ListView1.Items.Count - 1
                     ListView1.Items(d).Checked = False
                 Next
             End If

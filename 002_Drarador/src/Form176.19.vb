@@ -241,7 +241,7 @@ Partial Public Class Form176
 
                 '--------------------
 
-                d_price = New Decimal(Math.Round(Convert.ToDouble(d_price / TextBox1.Text.Trim), countn.NumberDecimalDigits))
+                d_price = New Decimal(Math.Round(Convert.ToDouble(d_price / TextBox1.Text.Trim), f_count))
                 d_price = New Decimal(CDbl(d_price.ToString(countn)))
             Else
                 d_price = "0"
@@ -418,7 +418,7 @@ Partial Public Class Form176
         End If
 
         ' Unlike Get_price, this result is rounded but not divided by an exchange rate.
-        d_price = New Decimal(Math.Round(Convert.ToDouble(pmony2.ToString(countn)), countn.NumberDecimalDigits))
+        d_price = New Decimal(Math.Round(Convert.ToDouble(pmony2.ToString(countn)), f_count))
 
     End Sub
 

@@ -491,7 +491,7 @@ Partial Public Class Form231
         Dim ms2 As Decimal = 0
         ' Rows 0 to cr11 are read, including cr11. cr11 must be less than the grid's row count, or
         ' the indexer throws.
-        For n1 = 0 To cr11
+        For n1 As Integer = 0 To cr11
             ms1 = Val(DataGridView2(2, n1).Value)
             ' A missing, zero or negative quantity is written back as 1. Every line therefore
             ' counts at least once in both totals.

@@ -1,0 +1,3 @@
+Partial Public Class Form120
+    Dim zx As Integer
+End Class

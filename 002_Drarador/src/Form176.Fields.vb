@@ -1,0 +1,3 @@
+Partial Public Class Form176
+    Dim tss15 As String
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class Form215
+    Dim strtdate As String
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class Form217
+    Dim mat_code As String
+End Class
