@@ -251,7 +251,7 @@ Partial Public Class Form167
 
     ''' <summary>
     ''' Works out every line (units, discounts, VAT) and the totals; as in Form103, the invoice this
-    ''' quotation copies.
+    ''' quotation copies, less the sales-agent commission columns a quotation has no place for.
     ''' </summary>
     Public Sub Refdata()
         Dim rr As Integer
@@ -291,8 +291,6 @@ Partial Public Class Form167
                 mjmer = 0
                 mjme = 0
                 mjmek = 0
-                Dim jumma_to As Decimal = Decimal.Zero
-                Dim jumma_to11 As Decimal = Decimal.Zero
                 For v As Integer = 0 To cr12
                     ' Percentage mode: Column8 is a percent of the price in Column7. Price 200 at
                     ' 10 gives a discount of 20 and Column9 = 180. The discount is rounded to
@@ -547,88 +545,8 @@ Partial Public Class Form167
                     dg_doo = 2
                     ' Column49 is the line total after tax.
                     DataGridView1.Rows(v).Cells("Column49").Value = Val(DataGridView1.Rows(v).Cells("Column44").Value) * Val(DataGridView1.Rows(v).Cells("Column3").Value)
-                    ' الضريبة على المبلغ
-                    If ToolStripComboBox3.Text <> "" Then
-                        If DataGridView1.Rows(v).Cells("Column1").Value <> "" Then
-                            Dim kk As Decimal
-                            If Val(CDbl(DataGridView1.Rows(v).Cells("Column68").Value)) = "1" Then
-                                ' Mode 1 is a percentage per_amou, rounded to 3 decimals. Basis 1
-                                ' is the net price and basis 2 is the net price less Column66. For
-                                ' example, 180 × 5 / 100 = 9.000.
-                                If Val(CDbl(DataGridView1.Rows(v).Cells("Column62").Value)) = "1" Then
-                                    qq = Val(CDbl(DataGridView1.Rows(v).Cells("Column9").Value))
-                                    qq = (qq * per_amou) / 100
-                                    qq = CDbl(qq.ToString("N3"))
-                                    kk = qq * Val(CDbl(DataGridView1.Rows(v).Cells("Column3").Value))
-                                ElseIf Val(CDbl(DataGridView1.Rows(v).Cells("Column62").Value)) = 2 Then
-                                    qq = Val(CDbl(DataGridView1.Rows(v).Cells("Column9").Value)) - Val(CDbl(DataGridView1.Rows(v).Cells("Column66").Value))
-                                    qq = (qq * per_amou) / 100
-                                    qq = CDbl(qq.ToString("N3"))
-                                End If
-                            ElseIf Val(CDbl(DataGridView1.Rows(v).Cells("Column68").Value)) = "2" Then
-                                ' Mode 2 keeps the per-unit amount already held in Column63.
-                                qq = Val(CDbl(DataGridView1.Rows(v).Cells("Column63").Value))
-                            ElseIf Val(CDbl(DataGridView1.Rows(v).Cells("Column68").Value)) = "3" Then
-                                ' Mode 3 copies Column69 into Column63. When that amount is zero,
-                                ' it falls back to the percentage rule from mode 1.
-                                qq = Val(CDbl(DataGridView1.Rows(v).Cells("Column69").Value))
-                                dg_doo = 2
-                                DataGridView1.Rows(v).Cells("Column63").Value = qq
-                                dg_doo = 2
-                                DataGridView1.Rows(v).Cells("Column64").Value = qq * Val(CDbl(DataGridView1.Rows(v).Cells("Column66").Value))
-                                If qq = 0 Then
-                                    If Val(CDbl(DataGridView1.Rows(v).Cells("Column62").Value)) = "1" Then
-                                        qq = Val(CDbl(DataGridView1.Rows(v).Cells("Column9").Value))
-                                        qq = (qq * per_amou) / 100
-                                        qq = CDbl(qq.ToString("N3"))
-                                    ElseIf Val(CDbl(DataGridView1.Rows(v).Cells("Column62").Value)) = "2" Then
-                                        qq = Val(CDbl(DataGridView1.Rows(v).Cells("Column9").Value)) - Val(CDbl(DataGridView1.Rows(v).Cells("Column66").Value))
-                                        qq = (qq * per_amou) / 100
-                                        qq = CDbl(qq.ToString("N3"))
-                                    End If
-                                End If
-                            End If
-                            kk = qq * Val(CDbl(DataGridView1.Rows(v).Cells("Column3").Value))
-                            DataGridView1.Rows(v).Cells("Column63").Value = qq
-                            DataGridView1.Rows(v).Cells("Column64").Value = kk
-                            jumma_to = jumma_to + DataGridView1.Rows(v).Cells("Column64").Value
-                            Dim nnn As Decimal
-                            ' Column65 shows the extra tax back as a percent of the net price: 9 ×
-                            ' 100 / 180 = 5.00. A zero net price gives 0 to avoid dividing by
-                            ' zero.
-                            If Val(CDbl(DataGridView1.Rows(v).Cells("Column9").Value)) <> 0 Then
-                                nnn = (qq * 100) / Val(CDbl(DataGridView1.Rows(v).Cells("Column9").Value))
-                                nnn = CDbl(nnn.ToString("N2"))
-                            Else
-                                nnn = 0
-                            End If
-                            dg_doo = 2
-                            DataGridView1.Rows(v).Cells("Column65").Value = nnn
-                        End If
-                    Else
-                        ' With no extra tax selected, named rows have the extra-tax columns
-                        ' cleared.
-                        If DataGridView1.Rows(v).Cells("Column1").Value <> "" Then
-                            dg_doo = 2
-                            DataGridView1.Rows(v).Cells("Column63").Value = 0
-                            dg_doo = 2
-                            DataGridView1.Rows(v).Cells("Column64").Value = 0
-                            dg_doo = 2
-                            DataGridView1.Rows(v).Cells("Column65").Value = 0
-                            dg_doo = 2
-                            DataGridView1.Rows(v).Cells("Column67").Value = Val(CDbl(DataGridView1.Rows(v).Cells("Column66").Value)) * Val(CDbl(DataGridView1.Rows(v).Cells("Column3").Value))
-                        End If
-                    End If
-                    ' Column67 is always Column66 times quantity, whether or not the extra tax
-                    ' applies. Its sum goes to Label72.
-                    DataGridView1.Rows(v).Cells("Column67").Value = Val(CDbl(DataGridView1.Rows(v).Cells("Column66").Value)) * Val(CDbl(DataGridView1.Rows(v).Cells("Column3").Value))
-                    jumma_to11 = jumma_to11 + Val(DataGridView1.Rows(v).Cells("Column67").Value)
                 Next
                 ' Totals are rounded to 3 decimals first, then formatted with countn for display.
-                jumma_to = CDbl(jumma_to.ToString("N3"))
-                Label69.Text = CDbl(jumma_to.ToString(countn))
-                jumma_to11 = CDbl(jumma_to11.ToString("N3"))
-                Label72.Text = CDbl(jumma_to11.ToString(countn))
                 Label22.Text = CDbl(mjme.ToString(countn))
                 If bas738 = "1" Or bas738 = "" Then
                     TextBox40.Text = CDbl(mjmer.ToString(countn))

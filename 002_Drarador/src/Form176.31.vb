@@ -1571,4 +1571,44 @@ Partial Public Class Form176
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Readies the rows of the invoice about to be read (bill3, bnumber dd) for Process3_Exited,
+    ''' which reads their columns straight into the screen: a column left empty (NULL) by a row
+    ''' written before the column was added (tahdith205 adds bill71 to bill157) gets "" as text or 0
+    ''' as a number. Written (no sibling holds it): nothing else shows its job.
+    ''' </summary>
+    Sub update_bill3()
+        Try
+            Dim dt As New DataTable
+            Dim da As New SqlDataAdapter("select * from bill3 where bnumber = @dd", CSUD)
+            da.SelectCommand.Parameters.AddWithValue("@dd", If(CStr(dd), ""))
+            da.Fill(dt)
+            For Each r As DataRow In dt.Rows
+                Dim sets As New List(Of String)
+                Dim cmd As New SqlCommand()
+                For Each c As DataColumn In dt.Columns
+                    If c.ColumnName.ToLower = "serial" OrElse Not IsDBNull(r(c)) Then Continue For
+                    sets.Add("[" & c.ColumnName & "] = @p" & sets.Count)
+                    If c.DataType Is GetType(String) Then
+                        cmd.Parameters.AddWithValue("@p" & (sets.Count - 1), "")
+                    Else
+                        cmd.Parameters.AddWithValue("@p" & (sets.Count - 1), 0)
+                    End If
+                Next
+                If sets.Count = 0 Then Continue For
+                cmd.Parameters.AddWithValue("@serial", r("serial"))
+                cmd.CommandText = "update bill3 set " & String.Join(",", sets) & " where serial = @serial"
+                cmd.Connection = New SqlConnection(CSUD)
+                Try
+                    cmd.Connection.Open()
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cmd.Connection.Close()
+                End Try
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2463")
+        End Try
+    End Sub
 End Class

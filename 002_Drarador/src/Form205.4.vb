@@ -459,4 +459,26 @@ Partial Public Class Form205
     Private Sub ListView2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
 
     End Sub
+
+    ''' <summary>
+    ''' Closes the lookup lists (groups ListBox1, accounts ListBox2, items ListView2), as the
+    ''' invoices' Label40 closes their lookup panel and the voucher forms' labels close theirs.
+    ''' </summary>
+    Private Sub Label40_Click(sender As Object, e As EventArgs) Handles Label40.Click
+        ListBox1.Visible = False
+        ListBox2.Visible = False
+        ListView2.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Prints the profit grid as it stands, through the grid printer the invoices' print buttons use
+    ''' (Form103, Form263). Written: no sibling report shows this report's caltevik layout.
+    ''' </summary>
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+        Try
+            Call JbsaPrintDataGridView.PrintJbsaDataGridView.Print_Grid(DataGridView1)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4257")
+        End Try
+    End Sub
 End Class

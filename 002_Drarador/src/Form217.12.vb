@@ -418,6 +418,8 @@ Partial Public Class Form217
 
     ' ---- Handlers and routines this invoice lacked; its mirror Form177 (entry invoice) holds them. ----
 
+    Dim code_materil As String
+
     ''' <summary>
     ''' Logs the exit in libraa21, as Form177 does for entry invoices.
     ''' </summary>

@@ -430,6 +430,8 @@ Partial Public Class Form251
 
     ' ---- Handlers and routines this invoice lacked, each from the sibling named in its summary. ----
 
+    Dim rtd, ACC_VAT11 As String
+
     ''' <summary>
     ''' The screen is set up by Process5_Exited (title, accounts, a new invoice), which Load calls
     ''' as Form217 and Form176 do; ttranim1 "rr" makes the grid edit on the first keystroke.
