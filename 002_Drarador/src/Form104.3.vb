@@ -289,11 +289,11 @@ Partial Public Class Form104
 
                     If (AscW(xx) >= 65 And AscW(xx) <= 90) Or (AscW(xx) >= 97 And AscW(xx) <= 122) Then
                         If xx = "z" Then
-                            TextBox12.Text = lnumbr.Substring(0, lnumbr.Length - 1) & "aa"
+                            new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) & "aa"
                         ElseIf xx = "Z" Then
-                            TextBox12.Text = lnumbr.Substring(0, lnumbr.Length - 1) & "AA"
+                            new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) & "AA"
                         Else
-                            TextBox12.Text = lnumbr.Substring(0, lnumbr.Length - 1) & Chr(AscW(xx) + 1)
+                            new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) & Chr(AscW(xx) + 1)
                         End If
                     Else
                         ' This is the "9" rollover. With cuti = 0 the scanned characters form one
