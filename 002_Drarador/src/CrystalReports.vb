@@ -142,6 +142,10 @@ End Class
 
 Public Class CrystalReport51
     Inherits ReportDocument
+
+    Public Sub New()
+        MyBase.New("tbond", "tbond1")
+    End Sub
 End Class
 
 Public Class CrystalReport52
