@@ -55,4 +55,978 @@ Partial Class Form10
     Friend WithEvents Label36 As Label
     Friend WithEvents Label37 As Label
     Friend WithEvents ListBox6 As ListBox
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ListBox2 = New System.Windows.Forms.ListBox()
+        Me.ListBox4 = New System.Windows.Forms.ListBox()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.DateTimePicker5 = New System.Windows.Forms.DateTimePicker()
+        Me.DateTimePicker6 = New System.Windows.Forms.DateTimePicker()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.DateTimePicker7 = New System.Windows.Forms.DateTimePicker()
+        Me.DateTimePicker8 = New System.Windows.Forms.DateTimePicker()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.TextBox10 = New System.Windows.Forms.TextBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.DateTimePicker9 = New System.Windows.Forms.DateTimePicker()
+        Me.DateTimePicker10 = New System.Windows.Forms.DateTimePicker()
+        Me.Button4 = New System.Windows.Forms.Button()
+        Me.TextBox11 = New System.Windows.Forms.TextBox()
+        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
+        Me.TextBox13 = New System.Windows.Forms.TextBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.CheckBox11 = New System.Windows.Forms.CheckBox()
+        Me.TextBox14 = New System.Windows.Forms.TextBox()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.ListBox3 = New System.Windows.Forms.ListBox()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.TextBox15 = New System.Windows.Forms.TextBox()
+        Me.TextBox16 = New System.Windows.Forms.TextBox()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.TextBox17 = New System.Windows.Forms.TextBox()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.ListBox5 = New System.Windows.Forms.ListBox()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.Button5 = New System.Windows.Forms.Button()
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.TextBox20 = New System.Windows.Forms.TextBox()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.TextBox19 = New System.Windows.Forms.TextBox()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.TextBox21 = New System.Windows.Forms.TextBox()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton9 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton10 = New System.Windows.Forms.RadioButton()
+        Me.TextBox22 = New System.Windows.Forms.TextBox()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.ListBox6 = New System.Windows.Forms.ListBox()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
+        Me.CheckBox4 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox5 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox6 = New System.Windows.Forms.CheckBox()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.CheckBox7 = New System.Windows.Forms.CheckBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.CheckBox8 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox9 = New System.Windows.Forms.CheckBox()
+        Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
+        Me.CheckBox10 = New System.Windows.Forms.CheckBox()
+        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.TextBox8 = New System.Windows.Forms.TextBox()
+        Me.DateTimePicker3 = New System.Windows.Forms.DateTimePicker()
+        Me.DateTimePicker4 = New System.Windows.Forms.DateTimePicker()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.RadioButton5 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
+        Me.Panel3.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.Panel5.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ListBox2
+        '
+        Me.ListBox2.Location = New System.Drawing.Point(310, 362)
+        Me.ListBox2.Name = "ListBox2"
+        Me.ListBox2.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox2.TabIndex = 0
+        Me.ListBox2.Visible = False
+        '
+        'ListBox4
+        '
+        Me.ListBox4.Location = New System.Drawing.Point(466, 362)
+        Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox4.TabIndex = 1
+        Me.ListBox4.Visible = False
+        '
+        'ListBox1
+        '
+        Me.ListBox1.Location = New System.Drawing.Point(8, 415)
+        Me.ListBox1.Name = "ListBox1"
+        Me.ListBox1.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox1.TabIndex = 2
+        Me.ListBox1.Visible = False
+        '
+        'Label14
+        '
+        Me.Label14.Location = New System.Drawing.Point(8, 33)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(120, 20)
+        Me.Label14.TabIndex = 3
+        Me.Label14.Text = "Label14"
+        '
+        'Label15
+        '
+        Me.Label15.Location = New System.Drawing.Point(134, 33)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(120, 20)
+        Me.Label15.TabIndex = 4
+        Me.Label15.Text = "Label15"
+        '
+        'DateTimePicker5
+        '
+        Me.DateTimePicker5.Location = New System.Drawing.Point(260, 33)
+        Me.DateTimePicker5.Name = "DateTimePicker5"
+        Me.DateTimePicker5.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker5.TabIndex = 5
+        '
+        'DateTimePicker6
+        '
+        Me.DateTimePicker6.Location = New System.Drawing.Point(416, 33)
+        Me.DateTimePicker6.Name = "DateTimePicker6"
+        Me.DateTimePicker6.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker6.TabIndex = 6
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(572, 33)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(100, 26)
+        Me.Button2.TabIndex = 7
+        Me.Button2.Text = "Button2"
+        '
+        'TextBox9
+        '
+        Me.TextBox9.Location = New System.Drawing.Point(678, 33)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox9.TabIndex = 8
+        '
+        'Label16
+        '
+        Me.Label16.Location = New System.Drawing.Point(834, 33)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(120, 20)
+        Me.Label16.TabIndex = 9
+        Me.Label16.Text = "Label16"
+        '
+        'DateTimePicker7
+        '
+        Me.DateTimePicker7.Location = New System.Drawing.Point(8, 65)
+        Me.DateTimePicker7.Name = "DateTimePicker7"
+        Me.DateTimePicker7.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker7.TabIndex = 10
+        '
+        'DateTimePicker8
+        '
+        Me.DateTimePicker8.Location = New System.Drawing.Point(164, 65)
+        Me.DateTimePicker8.Name = "DateTimePicker8"
+        Me.DateTimePicker8.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker8.TabIndex = 11
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(320, 65)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(100, 26)
+        Me.Button3.TabIndex = 12
+        Me.Button3.Text = "Button3"
+        '
+        'TextBox10
+        '
+        Me.TextBox10.Location = New System.Drawing.Point(426, 65)
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox10.TabIndex = 13
+        '
+        'Label17
+        '
+        Me.Label17.Location = New System.Drawing.Point(582, 65)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(120, 20)
+        Me.Label17.TabIndex = 14
+        Me.Label17.Text = "Label17"
+        '
+        'DateTimePicker9
+        '
+        Me.DateTimePicker9.Location = New System.Drawing.Point(708, 65)
+        Me.DateTimePicker9.Name = "DateTimePicker9"
+        Me.DateTimePicker9.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker9.TabIndex = 15
+        '
+        'DateTimePicker10
+        '
+        Me.DateTimePicker10.Location = New System.Drawing.Point(8, 97)
+        Me.DateTimePicker10.Name = "DateTimePicker10"
+        Me.DateTimePicker10.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker10.TabIndex = 16
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(164, 97)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(100, 26)
+        Me.Button4.TabIndex = 17
+        Me.Button4.Text = "Button4"
+        '
+        'TextBox11
+        '
+        Me.TextBox11.Location = New System.Drawing.Point(270, 97)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox11.TabIndex = 18
+        '
+        'TextBox12
+        '
+        Me.TextBox12.Location = New System.Drawing.Point(426, 97)
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox12.TabIndex = 19
+        '
+        'Label18
+        '
+        Me.Label18.Location = New System.Drawing.Point(582, 97)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(120, 20)
+        Me.Label18.TabIndex = 20
+        Me.Label18.Text = "Label18"
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.RadioButton1)
+        Me.Panel3.Controls.Add(Me.RadioButton2)
+        Me.Panel3.Location = New System.Drawing.Point(8, 129)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(298, 32)
+        Me.Panel3.TabIndex = 21
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton1.TabIndex = 0
+        Me.RadioButton1.Text = "RadioButton1"
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton2.TabIndex = 1
+        Me.RadioButton2.Text = "RadioButton2"
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.Location = New System.Drawing.Point(312, 129)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton7.TabIndex = 22
+        Me.RadioButton7.Text = "RadioButton7"
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.Location = New System.Drawing.Point(458, 129)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton8.TabIndex = 23
+        Me.RadioButton8.Text = "RadioButton8"
+        '
+        'TextBox13
+        '
+        Me.TextBox13.Location = New System.Drawing.Point(604, 129)
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox13.TabIndex = 24
+        '
+        'Label19
+        '
+        Me.Label19.Location = New System.Drawing.Point(760, 129)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(120, 20)
+        Me.Label19.TabIndex = 25
+        Me.Label19.Text = "Label19"
+        '
+        'Label21
+        '
+        Me.Label21.Location = New System.Drawing.Point(8, 167)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(120, 20)
+        Me.Label21.TabIndex = 26
+        Me.Label21.Text = "Label21"
+        '
+        'CheckBox11
+        '
+        Me.CheckBox11.Location = New System.Drawing.Point(134, 167)
+        Me.CheckBox11.Name = "CheckBox11"
+        Me.CheckBox11.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox11.TabIndex = 27
+        Me.CheckBox11.Text = "CheckBox11"
+        '
+        'TextBox14
+        '
+        Me.TextBox14.Location = New System.Drawing.Point(280, 167)
+        Me.TextBox14.Name = "TextBox14"
+        Me.TextBox14.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox14.TabIndex = 28
+        '
+        'Label22
+        '
+        Me.Label22.Location = New System.Drawing.Point(436, 167)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(120, 20)
+        Me.Label22.TabIndex = 29
+        Me.Label22.Text = "Label22"
+        '
+        'ListBox3
+        '
+        Me.ListBox3.Location = New System.Drawing.Point(604, 149)
+        Me.ListBox3.Name = "ListBox3"
+        Me.ListBox3.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox3.TabIndex = 30
+        Me.ListBox3.Visible = False
+        '
+        'Label23
+        '
+        Me.Label23.Location = New System.Drawing.Point(562, 167)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(120, 20)
+        Me.Label23.TabIndex = 31
+        Me.Label23.Text = "Label23"
+        '
+        'TextBox15
+        '
+        Me.TextBox15.Location = New System.Drawing.Point(688, 167)
+        Me.TextBox15.Name = "TextBox15"
+        Me.TextBox15.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox15.TabIndex = 32
+        '
+        'TextBox16
+        '
+        Me.TextBox16.Location = New System.Drawing.Point(8, 193)
+        Me.TextBox16.Name = "TextBox16"
+        Me.TextBox16.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox16.TabIndex = 33
+        '
+        'Label24
+        '
+        Me.Label24.Location = New System.Drawing.Point(164, 193)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(120, 20)
+        Me.Label24.TabIndex = 34
+        Me.Label24.Text = "Label24"
+        '
+        'TextBox17
+        '
+        Me.TextBox17.Location = New System.Drawing.Point(290, 193)
+        Me.TextBox17.Name = "TextBox17"
+        Me.TextBox17.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox17.TabIndex = 35
+        '
+        'Label26
+        '
+        Me.Label26.Location = New System.Drawing.Point(446, 193)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(120, 20)
+        Me.Label26.TabIndex = 36
+        Me.Label26.Text = "Label26"
+        '
+        'Label27
+        '
+        Me.Label27.Location = New System.Drawing.Point(572, 193)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(120, 20)
+        Me.Label27.TabIndex = 37
+        Me.Label27.Text = "Label27"
+        '
+        'ListBox5
+        '
+        Me.ListBox5.Location = New System.Drawing.Point(290, 213)
+        Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox5.TabIndex = 38
+        Me.ListBox5.Visible = False
+        '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(698, 193)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.TabIndex = 39
+        Me.Label28.Text = "Label28"
+        '
+        'Button5
+        '
+        Me.Button5.Location = New System.Drawing.Point(824, 193)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(100, 26)
+        Me.Button5.TabIndex = 40
+        Me.Button5.Text = "Button5"
+        '
+        'Label33
+        '
+        Me.Label33.Location = New System.Drawing.Point(8, 225)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(120, 20)
+        Me.Label33.TabIndex = 41
+        Me.Label33.Text = "Label33"
+        '
+        'TextBox20
+        '
+        Me.TextBox20.Location = New System.Drawing.Point(134, 225)
+        Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox20.TabIndex = 42
+        '
+        'Label32
+        '
+        Me.Label32.Location = New System.Drawing.Point(290, 225)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(120, 20)
+        Me.Label32.TabIndex = 43
+        Me.Label32.Text = "Label32"
+        '
+        'TextBox19
+        '
+        Me.TextBox19.Location = New System.Drawing.Point(416, 225)
+        Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox19.TabIndex = 44
+        '
+        'Label31
+        '
+        Me.Label31.Location = New System.Drawing.Point(572, 225)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(120, 20)
+        Me.Label31.TabIndex = 45
+        Me.Label31.Text = "Label31"
+        '
+        'TextBox18
+        '
+        Me.TextBox18.Location = New System.Drawing.Point(698, 225)
+        Me.TextBox18.Name = "TextBox18"
+        Me.TextBox18.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox18.TabIndex = 46
+        '
+        'Label29
+        '
+        Me.Label29.Location = New System.Drawing.Point(854, 225)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(120, 20)
+        Me.Label29.TabIndex = 47
+        Me.Label29.Text = "Label29"
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(8, 251)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(120, 20)
+        Me.Label34.TabIndex = 48
+        Me.Label34.Text = "Label34"
+        '
+        'TextBox21
+        '
+        Me.TextBox21.Location = New System.Drawing.Point(134, 251)
+        Me.TextBox21.Name = "TextBox21"
+        Me.TextBox21.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox21.TabIndex = 49
+        '
+        'Panel4
+        '
+        Me.Panel4.Controls.Add(Me.RadioButton4)
+        Me.Panel4.Controls.Add(Me.RadioButton3)
+        Me.Panel4.Location = New System.Drawing.Point(290, 251)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(298, 32)
+        Me.Panel4.TabIndex = 50
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton4.TabIndex = 0
+        Me.RadioButton4.Text = "RadioButton4"
+        '
+        'RadioButton3
+        '
+        Me.RadioButton3.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton3.TabIndex = 1
+        Me.RadioButton3.Text = "RadioButton3"
+        '
+        'RadioButton9
+        '
+        Me.RadioButton9.Location = New System.Drawing.Point(594, 251)
+        Me.RadioButton9.Name = "RadioButton9"
+        Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton9.TabIndex = 51
+        Me.RadioButton9.Text = "RadioButton9"
+        '
+        'RadioButton10
+        '
+        Me.RadioButton10.Location = New System.Drawing.Point(740, 251)
+        Me.RadioButton10.Name = "RadioButton10"
+        Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton10.TabIndex = 52
+        Me.RadioButton10.Text = "RadioButton10"
+        '
+        'TextBox22
+        '
+        Me.TextBox22.Location = New System.Drawing.Point(8, 289)
+        Me.TextBox22.Name = "TextBox22"
+        Me.TextBox22.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox22.TabIndex = 53
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(164, 289)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(120, 20)
+        Me.Label36.TabIndex = 54
+        Me.Label36.Text = "Label36"
+        '
+        'Label37
+        '
+        Me.Label37.Location = New System.Drawing.Point(290, 289)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.TabIndex = 55
+        Me.Label37.Text = "Label37"
+        '
+        'ListBox6
+        '
+        Me.ListBox6.Location = New System.Drawing.Point(8, 309)
+        Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox6.TabIndex = 56
+        Me.ListBox6.Visible = False
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.Location = New System.Drawing.Point(416, 289)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox1.TabIndex = 57
+        Me.CheckBox1.Text = "CheckBox1"
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.Location = New System.Drawing.Point(562, 289)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox2.TabIndex = 58
+        Me.CheckBox2.Text = "CheckBox2"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Location = New System.Drawing.Point(708, 289)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox1.TabIndex = 59
+        '
+        'DateTimePicker1
+        '
+        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 315)
+        Me.DateTimePicker1.Name = "DateTimePicker1"
+        Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker1.TabIndex = 60
+        '
+        'CheckBox4
+        '
+        Me.CheckBox4.Location = New System.Drawing.Point(164, 315)
+        Me.CheckBox4.Name = "CheckBox4"
+        Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox4.TabIndex = 61
+        Me.CheckBox4.Text = "CheckBox4"
+        '
+        'CheckBox3
+        '
+        Me.CheckBox3.Location = New System.Drawing.Point(310, 315)
+        Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox3.TabIndex = 62
+        Me.CheckBox3.Text = "CheckBox3"
+        '
+        'CheckBox5
+        '
+        Me.CheckBox5.Location = New System.Drawing.Point(456, 315)
+        Me.CheckBox5.Name = "CheckBox5"
+        Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox5.TabIndex = 63
+        Me.CheckBox5.Text = "CheckBox5"
+        '
+        'CheckBox6
+        '
+        Me.CheckBox6.Location = New System.Drawing.Point(602, 315)
+        Me.CheckBox6.Name = "CheckBox6"
+        Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox6.TabIndex = 64
+        Me.CheckBox6.Text = "CheckBox6"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.ToolStripButton2, Me.ToolStripButton5})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
+        Me.ToolStrip1.TabIndex = 65
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        '
+        'ToolStripButton2
+        '
+        Me.ToolStripButton2.Name = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
+        '
+        'ToolStripButton5
+        '
+        Me.ToolStripButton5.Name = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "ToolStripButton5"
+        '
+        'ComboBox3
+        '
+        Me.ComboBox3.Location = New System.Drawing.Point(748, 315)
+        Me.ComboBox3.Name = "ComboBox3"
+        Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox3.TabIndex = 66
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Location = New System.Drawing.Point(8, 342)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox2.TabIndex = 67
+        '
+        'CheckBox7
+        '
+        Me.CheckBox7.Location = New System.Drawing.Point(164, 342)
+        Me.CheckBox7.Name = "CheckBox7"
+        Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox7.TabIndex = 68
+        Me.CheckBox7.Text = "CheckBox7"
+        '
+        'TextBox3
+        '
+        Me.TextBox3.Location = New System.Drawing.Point(310, 342)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox3.TabIndex = 69
+        '
+        'TextBox4
+        '
+        Me.TextBox4.Location = New System.Drawing.Point(466, 342)
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox4.TabIndex = 70
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.Location = New System.Drawing.Point(622, 342)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox1.TabIndex = 71
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Location = New System.Drawing.Point(778, 342)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox5.TabIndex = 72
+        '
+        'TextBox6
+        '
+        Me.TextBox6.Location = New System.Drawing.Point(8, 369)
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox6.TabIndex = 73
+        '
+        'CheckBox8
+        '
+        Me.CheckBox8.Location = New System.Drawing.Point(164, 369)
+        Me.CheckBox8.Name = "CheckBox8"
+        Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox8.TabIndex = 74
+        Me.CheckBox8.Text = "CheckBox8"
+        '
+        'CheckBox9
+        '
+        Me.CheckBox9.Location = New System.Drawing.Point(310, 369)
+        Me.CheckBox9.Name = "CheckBox9"
+        Me.CheckBox9.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox9.TabIndex = 75
+        Me.CheckBox9.Text = "CheckBox9"
+        '
+        'DateTimePicker2
+        '
+        Me.DateTimePicker2.Location = New System.Drawing.Point(456, 369)
+        Me.DateTimePicker2.Name = "DateTimePicker2"
+        Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker2.TabIndex = 76
+        '
+        'CheckBox10
+        '
+        Me.CheckBox10.Location = New System.Drawing.Point(612, 369)
+        Me.CheckBox10.Name = "CheckBox10"
+        Me.CheckBox10.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox10.TabIndex = 77
+        Me.CheckBox10.Text = "CheckBox10"
+        '
+        'TextBox7
+        '
+        Me.TextBox7.Location = New System.Drawing.Point(758, 369)
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox7.TabIndex = 78
+        '
+        'TextBox8
+        '
+        Me.TextBox8.Location = New System.Drawing.Point(8, 395)
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox8.TabIndex = 79
+        '
+        'DateTimePicker3
+        '
+        Me.DateTimePicker3.Location = New System.Drawing.Point(164, 395)
+        Me.DateTimePicker3.Name = "DateTimePicker3"
+        Me.DateTimePicker3.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker3.TabIndex = 80
+        '
+        'DateTimePicker4
+        '
+        Me.DateTimePicker4.Location = New System.Drawing.Point(320, 395)
+        Me.DateTimePicker4.Name = "DateTimePicker4"
+        Me.DateTimePicker4.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker4.TabIndex = 81
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(476, 395)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 82
+        Me.Button1.Text = "Button1"
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(582, 395)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(120, 20)
+        Me.Label5.TabIndex = 83
+        Me.Label5.Text = "Label5"
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(708, 395)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(120, 20)
+        Me.Label10.TabIndex = 84
+        Me.Label10.Text = "Label10"
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(834, 395)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(120, 20)
+        Me.Label11.TabIndex = 85
+        Me.Label11.Text = "Label11"
+        '
+        'Panel5
+        '
+        Me.Panel5.Controls.Add(Me.RadioButton5)
+        Me.Panel5.Controls.Add(Me.RadioButton6)
+        Me.Panel5.Location = New System.Drawing.Point(8, 427)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(298, 32)
+        Me.Panel5.TabIndex = 86
+        '
+        'RadioButton5
+        '
+        Me.RadioButton5.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton5.Name = "RadioButton5"
+        Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton5.TabIndex = 0
+        Me.RadioButton5.Text = "RadioButton5"
+        '
+        'RadioButton6
+        '
+        Me.RadioButton6.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton6.Name = "RadioButton6"
+        Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton6.TabIndex = 1
+        Me.RadioButton6.Text = "RadioButton6"
+        '
+        'Form10
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(990, 475)
+        Me.Controls.Add(Me.ListBox2)
+        Me.Controls.Add(Me.ListBox4)
+        Me.Controls.Add(Me.ListBox1)
+        Me.Controls.Add(Me.ListBox3)
+        Me.Controls.Add(Me.ListBox5)
+        Me.Controls.Add(Me.ListBox6)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.DateTimePicker5)
+        Me.Controls.Add(Me.DateTimePicker6)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.TextBox9)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.DateTimePicker7)
+        Me.Controls.Add(Me.DateTimePicker8)
+        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.TextBox10)
+        Me.Controls.Add(Me.Label17)
+        Me.Controls.Add(Me.DateTimePicker9)
+        Me.Controls.Add(Me.DateTimePicker10)
+        Me.Controls.Add(Me.Button4)
+        Me.Controls.Add(Me.TextBox11)
+        Me.Controls.Add(Me.TextBox12)
+        Me.Controls.Add(Me.Label18)
+        Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.RadioButton7)
+        Me.Controls.Add(Me.RadioButton8)
+        Me.Controls.Add(Me.TextBox13)
+        Me.Controls.Add(Me.Label19)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.CheckBox11)
+        Me.Controls.Add(Me.TextBox14)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Label23)
+        Me.Controls.Add(Me.TextBox15)
+        Me.Controls.Add(Me.TextBox16)
+        Me.Controls.Add(Me.Label24)
+        Me.Controls.Add(Me.TextBox17)
+        Me.Controls.Add(Me.Label26)
+        Me.Controls.Add(Me.Label27)
+        Me.Controls.Add(Me.Label28)
+        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.Label33)
+        Me.Controls.Add(Me.TextBox20)
+        Me.Controls.Add(Me.Label32)
+        Me.Controls.Add(Me.TextBox19)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.TextBox18)
+        Me.Controls.Add(Me.Label29)
+        Me.Controls.Add(Me.Label34)
+        Me.Controls.Add(Me.TextBox21)
+        Me.Controls.Add(Me.Panel4)
+        Me.Controls.Add(Me.RadioButton9)
+        Me.Controls.Add(Me.RadioButton10)
+        Me.Controls.Add(Me.TextBox22)
+        Me.Controls.Add(Me.Label36)
+        Me.Controls.Add(Me.Label37)
+        Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.DateTimePicker1)
+        Me.Controls.Add(Me.CheckBox4)
+        Me.Controls.Add(Me.CheckBox3)
+        Me.Controls.Add(Me.CheckBox5)
+        Me.Controls.Add(Me.CheckBox6)
+        Me.Controls.Add(Me.ComboBox3)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.CheckBox7)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.TextBox4)
+        Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.TextBox6)
+        Me.Controls.Add(Me.CheckBox8)
+        Me.Controls.Add(Me.CheckBox9)
+        Me.Controls.Add(Me.DateTimePicker2)
+        Me.Controls.Add(Me.CheckBox10)
+        Me.Controls.Add(Me.TextBox7)
+        Me.Controls.Add(Me.TextBox8)
+        Me.Controls.Add(Me.DateTimePicker3)
+        Me.Controls.Add(Me.DateTimePicker4)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Name = "Form10"
+        Me.Text = "خيارات الملف"
+        Me.Panel5.ResumeLayout(False)
+        Me.Panel5.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel4.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
 End Class

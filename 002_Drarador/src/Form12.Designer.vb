@@ -50,4 +50,2283 @@ Partial Class Form12
     Friend WithEvents TextBox13 As TextBox
     Friend WithEvents Label92 As Label
     Friend WithEvents TextBox14 As TextBox
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Label93 = New System.Windows.Forms.Label()
+        Me.TextBox15 = New System.Windows.Forms.TextBox()
+        Me.Label94 = New System.Windows.Forms.Label()
+        Me.Button22 = New System.Windows.Forms.Button()
+        Me.Button23 = New System.Windows.Forms.Button()
+        Me.ContextMenu1 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem8 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem9 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem10 = New System.Windows.Forms.MenuItem()
+        Me.ContextMenu2 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem11 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem12 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem13 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem14 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem15 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem16 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem17 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem18 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem19 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem22 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem23 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem24 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem25 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem26 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem27 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem28 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem29 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem30 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem31 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem21 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem32 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem33 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem34 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem35 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem36 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem20 = New System.Windows.Forms.MenuItem()
+        Me.GroupBox14 = New System.Windows.Forms.GroupBox()
+        Me.ListBox12 = New System.Windows.Forms.ListBox()
+        Me.ListBox13 = New System.Windows.Forms.ListBox()
+        Me.Label96 = New System.Windows.Forms.Label()
+        Me.Label97 = New System.Windows.Forms.Label()
+        Me.ComboBox8 = New System.Windows.Forms.ComboBox()
+        Me.Label99 = New System.Windows.Forms.Label()
+        Me.ComboBox9 = New System.Windows.Forms.ComboBox()
+        Me.Label100 = New System.Windows.Forms.Label()
+        Me.ComboBox7 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox10 = New System.Windows.Forms.ComboBox()
+        Me.Label139 = New System.Windows.Forms.Label()
+        Me.ListBox69 = New System.Windows.Forms.ListBox()
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.Label115 = New System.Windows.Forms.Label()
+        Me.Label116 = New System.Windows.Forms.Label()
+        Me.Label71 = New System.Windows.Forms.Label()
+        Me.Button4 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.ListBox7 = New System.Windows.Forms.ListBox()
+        Me.ListBox8 = New System.Windows.Forms.ListBox()
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
+        Me.GroupBox9 = New System.Windows.Forms.GroupBox()
+        Me.Label77 = New System.Windows.Forms.Label()
+        Me.Label75 = New System.Windows.Forms.Label()
+        Me.Button19 = New System.Windows.Forms.Button()
+        Me.Label76 = New System.Windows.Forms.Label()
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label72 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.DomainUpDown1 = New System.Windows.Forms.DomainUpDown()
+        Me.Label207 = New System.Windows.Forms.Label()
+        Me.Label78 = New System.Windows.Forms.Label()
+        Me.Label79 = New System.Windows.Forms.Label()
+        Me.ComboBox4 = New System.Windows.Forms.ComboBox()
+        Me.Label74 = New System.Windows.Forms.Label()
+        Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.Label81 = New System.Windows.Forms.Label()
+        Me.Label80 = New System.Windows.Forms.Label()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Label82 = New System.Windows.Forms.Label()
+        Me.GroupBox12 = New System.Windows.Forms.GroupBox()
+        Me.Label84 = New System.Windows.Forms.Label()
+        Me.Label85 = New System.Windows.Forms.Label()
+        Me.Label83 = New System.Windows.Forms.Label()
+        Me.Label86 = New System.Windows.Forms.Label()
+        Me.Button20 = New System.Windows.Forms.Button()
+        Me.Button21 = New System.Windows.Forms.Button()
+        Me.GroupBox13 = New System.Windows.Forms.GroupBox()
+        Me.Label88 = New System.Windows.Forms.Label()
+        Me.TextBox14 = New System.Windows.Forms.TextBox()
+        Me.ListBox11 = New System.Windows.Forms.ListBox()
+        Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
+        Me.Label87 = New System.Windows.Forms.Label()
+        Me.Label89 = New System.Windows.Forms.Label()
+        Me.Label90 = New System.Windows.Forms.Label()
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.Label91 = New System.Windows.Forms.Label()
+        Me.TextBox13 = New System.Windows.Forms.TextBox()
+        Me.Label92 = New System.Windows.Forms.Label()
+        Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
+        Me.GroupBox23 = New System.Windows.Forms.GroupBox()
+        Me.Button52 = New System.Windows.Forms.Button()
+        Me.Button51 = New System.Windows.Forms.Button()
+        Me.Label218 = New System.Windows.Forms.Label()
+        Me.Label186 = New System.Windows.Forms.Label()
+        Me.Label185 = New System.Windows.Forms.Label()
+        Me.Label191 = New System.Windows.Forms.Label()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.ComboBox19 = New System.Windows.Forms.ComboBox()
+        Me.Label47 = New System.Windows.Forms.Label()
+        Me.Label46 = New System.Windows.Forms.Label()
+        Me.Label98 = New System.Windows.Forms.Label()
+        Me.Label95 = New System.Windows.Forms.Label()
+        Me.Label101 = New System.Windows.Forms.Label()
+        Me.Label102 = New System.Windows.Forms.Label()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.ListBox2 = New System.Windows.Forms.ListBox()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.DataGrid1 = New System.Windows.Forms.DataGrid()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.ListBox3 = New System.Windows.Forms.ListBox()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.TextBox8 = New System.Windows.Forms.TextBox()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.ListBox4 = New System.Windows.Forms.ListBox()
+        Me.ListBox6 = New System.Windows.Forms.ListBox()
+        Me.MainMenu1 = New System.Windows.Forms.MainMenu()
+        Me.MenuItem1 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem4 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem5 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem6 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem3 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem7 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem37 = New System.Windows.Forms.MenuItem()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label48 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.ListBox5 = New System.Windows.Forms.ListBox()
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.Label51 = New System.Windows.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label56 = New System.Windows.Forms.Label()
+        Me.TextBox11 = New System.Windows.Forms.TextBox()
+        Me.Label57 = New System.Windows.Forms.Label()
+        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Label59 = New System.Windows.Forms.Label()
+        Me.Button16 = New System.Windows.Forms.Button()
+        Me.Button15 = New System.Windows.Forms.Button()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label50 = New System.Windows.Forms.Label()
+        Me.Button18 = New System.Windows.Forms.Button()
+        Me.Button17 = New System.Windows.Forms.Button()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.ComboBox6 = New System.Windows.Forms.ComboBox()
+        Me.ListBox9 = New System.Windows.Forms.ListBox()
+        Me.ListBox10 = New System.Windows.Forms.ListBox()
+        Me.TextBox10 = New System.Windows.Forms.TextBox()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Button14 = New System.Windows.Forms.Button()
+        Me.Button13 = New System.Windows.Forms.Button()
+        Me.Button12 = New System.Windows.Forms.Button()
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Button11 = New System.Windows.Forms.Button()
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox()
+        Me.Label53 = New System.Windows.Forms.Label()
+        Me.Button10 = New System.Windows.Forms.Button()
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.Label55 = New System.Windows.Forms.Label()
+        Me.Label60 = New System.Windows.Forms.Label()
+        Me.Label61 = New System.Windows.Forms.Label()
+        Me.Label62 = New System.Windows.Forms.Label()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Label65 = New System.Windows.Forms.Label()
+        Me.Label63 = New System.Windows.Forms.Label()
+        Me.Label66 = New System.Windows.Forms.Label()
+        Me.Label67 = New System.Windows.Forms.Label()
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button6 = New System.Windows.Forms.Button()
+        Me.Button5 = New System.Windows.Forms.Button()
+        Me.GroupBox8 = New System.Windows.Forms.GroupBox()
+        Me.Label68 = New System.Windows.Forms.Label()
+        Me.Label69 = New System.Windows.Forms.Label()
+        Me.Label70 = New System.Windows.Forms.Label()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.GroupBox14.SuspendLayout()
+        Me.GroupBox9.SuspendLayout()
+        Me.GroupBox10.SuspendLayout()
+        Me.GroupBox11.SuspendLayout()
+        Me.GroupBox12.SuspendLayout()
+        Me.GroupBox13.SuspendLayout()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox23.SuspendLayout()
+        CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.GroupBox7.SuspendLayout()
+        Me.GroupBox8.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label93
+        '
+        Me.Label93.Location = New System.Drawing.Point(8, 8)
+        Me.Label93.Name = "Label93"
+        Me.Label93.Size = New System.Drawing.Size(120, 20)
+        Me.Label93.TabIndex = 0
+        Me.Label93.Text = "Label93"
+        '
+        'TextBox15
+        '
+        Me.TextBox15.Location = New System.Drawing.Point(134, 8)
+        Me.TextBox15.Name = "TextBox15"
+        Me.TextBox15.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox15.TabIndex = 1
+        '
+        'Label94
+        '
+        Me.Label94.Location = New System.Drawing.Point(290, 8)
+        Me.Label94.Name = "Label94"
+        Me.Label94.Size = New System.Drawing.Size(120, 20)
+        Me.Label94.TabIndex = 2
+        Me.Label94.Text = "Label94"
+        '
+        'Button22
+        '
+        Me.Button22.Location = New System.Drawing.Point(416, 8)
+        Me.Button22.Name = "Button22"
+        Me.Button22.Size = New System.Drawing.Size(100, 26)
+        Me.Button22.TabIndex = 3
+        Me.Button22.Text = "Button22"
+        '
+        'Button23
+        '
+        Me.Button23.Location = New System.Drawing.Point(522, 8)
+        Me.Button23.Name = "Button23"
+        Me.Button23.Size = New System.Drawing.Size(100, 26)
+        Me.Button23.TabIndex = 4
+        Me.Button23.Text = "Button23"
+        '
+        'ContextMenu1
+        '
+        Me.ContextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem8, Me.MenuItem9, Me.MenuItem10})
+        '
+        'MenuItem8
+        '
+        Me.MenuItem8.Index = 0
+        Me.MenuItem8.Text = "MenuItem8"
+        '
+        'MenuItem9
+        '
+        Me.MenuItem9.Index = 1
+        Me.MenuItem9.Text = "MenuItem9"
+        '
+        'MenuItem10
+        '
+        Me.MenuItem10.Index = 2
+        Me.MenuItem10.Text = "MenuItem10"
+        '
+        'ContextMenu2
+        '
+        Me.ContextMenu2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem11, Me.MenuItem12, Me.MenuItem13, Me.MenuItem14, Me.MenuItem15, Me.MenuItem16, Me.MenuItem17, Me.MenuItem18, Me.MenuItem19, Me.MenuItem22, Me.MenuItem23, Me.MenuItem24, Me.MenuItem25, Me.MenuItem26, Me.MenuItem27, Me.MenuItem28, Me.MenuItem29, Me.MenuItem30, Me.MenuItem31, Me.MenuItem21, Me.MenuItem32, Me.MenuItem33, Me.MenuItem34, Me.MenuItem35, Me.MenuItem36, Me.MenuItem20})
+        '
+        'MenuItem11
+        '
+        Me.MenuItem11.Index = 0
+        Me.MenuItem11.Text = "MenuItem11"
+        '
+        'MenuItem12
+        '
+        Me.MenuItem12.Index = 1
+        Me.MenuItem12.Text = "MenuItem12"
+        '
+        'MenuItem13
+        '
+        Me.MenuItem13.Index = 2
+        Me.MenuItem13.Text = "MenuItem13"
+        '
+        'MenuItem14
+        '
+        Me.MenuItem14.Index = 3
+        Me.MenuItem14.Text = "MenuItem14"
+        '
+        'MenuItem15
+        '
+        Me.MenuItem15.Index = 4
+        Me.MenuItem15.Text = "MenuItem15"
+        '
+        'MenuItem16
+        '
+        Me.MenuItem16.Index = 5
+        Me.MenuItem16.Text = "MenuItem16"
+        '
+        'MenuItem17
+        '
+        Me.MenuItem17.Index = 6
+        Me.MenuItem17.Text = "MenuItem17"
+        '
+        'MenuItem18
+        '
+        Me.MenuItem18.Index = 7
+        Me.MenuItem18.Text = "MenuItem18"
+        '
+        'MenuItem19
+        '
+        Me.MenuItem19.Index = 8
+        Me.MenuItem19.Text = "MenuItem19"
+        '
+        'MenuItem22
+        '
+        Me.MenuItem22.Index = 9
+        Me.MenuItem22.Text = "MenuItem22"
+        '
+        'MenuItem23
+        '
+        Me.MenuItem23.Index = 10
+        Me.MenuItem23.Text = "MenuItem23"
+        '
+        'MenuItem24
+        '
+        Me.MenuItem24.Index = 11
+        Me.MenuItem24.Text = "MenuItem24"
+        '
+        'MenuItem25
+        '
+        Me.MenuItem25.Index = 12
+        Me.MenuItem25.Text = "MenuItem25"
+        '
+        'MenuItem26
+        '
+        Me.MenuItem26.Index = 13
+        Me.MenuItem26.Text = "MenuItem26"
+        '
+        'MenuItem27
+        '
+        Me.MenuItem27.Index = 14
+        Me.MenuItem27.Text = "MenuItem27"
+        '
+        'MenuItem28
+        '
+        Me.MenuItem28.Index = 15
+        Me.MenuItem28.Text = "MenuItem28"
+        '
+        'MenuItem29
+        '
+        Me.MenuItem29.Index = 16
+        Me.MenuItem29.Text = "MenuItem29"
+        '
+        'MenuItem30
+        '
+        Me.MenuItem30.Index = 17
+        Me.MenuItem30.Text = "MenuItem30"
+        '
+        'MenuItem31
+        '
+        Me.MenuItem31.Index = 18
+        Me.MenuItem31.Text = "MenuItem31"
+        '
+        'MenuItem21
+        '
+        Me.MenuItem21.Index = 19
+        Me.MenuItem21.Text = "MenuItem21"
+        '
+        'MenuItem32
+        '
+        Me.MenuItem32.Index = 20
+        Me.MenuItem32.Text = "MenuItem32"
+        '
+        'MenuItem33
+        '
+        Me.MenuItem33.Index = 21
+        Me.MenuItem33.Text = "MenuItem33"
+        '
+        'MenuItem34
+        '
+        Me.MenuItem34.Index = 22
+        Me.MenuItem34.Text = "MenuItem34"
+        '
+        'MenuItem35
+        '
+        Me.MenuItem35.Index = 23
+        Me.MenuItem35.Text = "MenuItem35"
+        '
+        'MenuItem36
+        '
+        Me.MenuItem36.Index = 24
+        Me.MenuItem36.Text = "MenuItem36"
+        '
+        'MenuItem20
+        '
+        Me.MenuItem20.Index = 25
+        Me.MenuItem20.Text = "MenuItem20"
+        '
+        'GroupBox14
+        '
+        Me.GroupBox14.Controls.Add(Me.ListBox12)
+        Me.GroupBox14.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox14.Name = "GroupBox14"
+        Me.GroupBox14.Size = New System.Drawing.Size(216, 123)
+        Me.GroupBox14.TabIndex = 5
+        Me.GroupBox14.Text = "GroupBox14"
+        Me.GroupBox14.Visible = False
+        '
+        'ListBox12
+        '
+        Me.ListBox12.Location = New System.Drawing.Point(8, 20)
+        Me.ListBox12.Name = "ListBox12"
+        Me.ListBox12.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox12.TabIndex = 0
+        '
+        'ListBox13
+        '
+        Me.ListBox13.Location = New System.Drawing.Point(628, 8)
+        Me.ListBox13.Name = "ListBox13"
+        Me.ListBox13.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox13.TabIndex = 6
+        '
+        'Label96
+        '
+        Me.Label96.Location = New System.Drawing.Point(834, 8)
+        Me.Label96.Name = "Label96"
+        Me.Label96.Size = New System.Drawing.Size(120, 20)
+        Me.Label96.TabIndex = 7
+        Me.Label96.Text = "Label96"
+        '
+        'Label97
+        '
+        Me.Label97.Location = New System.Drawing.Point(8, 109)
+        Me.Label97.Name = "Label97"
+        Me.Label97.Size = New System.Drawing.Size(120, 20)
+        Me.Label97.TabIndex = 8
+        Me.Label97.Text = "Label97"
+        '
+        'ComboBox8
+        '
+        Me.ComboBox8.Location = New System.Drawing.Point(134, 109)
+        Me.ComboBox8.Name = "ComboBox8"
+        Me.ComboBox8.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox8.TabIndex = 9
+        '
+        'Label99
+        '
+        Me.Label99.Location = New System.Drawing.Point(290, 109)
+        Me.Label99.Name = "Label99"
+        Me.Label99.Size = New System.Drawing.Size(120, 20)
+        Me.Label99.TabIndex = 10
+        Me.Label99.Text = "Label99"
+        '
+        'ComboBox9
+        '
+        Me.ComboBox9.Location = New System.Drawing.Point(416, 109)
+        Me.ComboBox9.Name = "ComboBox9"
+        Me.ComboBox9.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox9.TabIndex = 11
+        '
+        'Label100
+        '
+        Me.Label100.Location = New System.Drawing.Point(572, 109)
+        Me.Label100.Name = "Label100"
+        Me.Label100.Size = New System.Drawing.Size(120, 20)
+        Me.Label100.TabIndex = 12
+        Me.Label100.Text = "Label100"
+        '
+        'ComboBox7
+        '
+        Me.ComboBox7.Location = New System.Drawing.Point(698, 109)
+        Me.ComboBox7.Name = "ComboBox7"
+        Me.ComboBox7.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox7.TabIndex = 13
+        '
+        'ComboBox10
+        '
+        Me.ComboBox10.Location = New System.Drawing.Point(8, 136)
+        Me.ComboBox10.Name = "ComboBox10"
+        Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox10.TabIndex = 14
+        '
+        'Label139
+        '
+        Me.Label139.Location = New System.Drawing.Point(164, 136)
+        Me.Label139.Name = "Label139"
+        Me.Label139.Size = New System.Drawing.Size(120, 20)
+        Me.Label139.TabIndex = 15
+        Me.Label139.Text = "Label139"
+        '
+        'ListBox69
+        '
+        Me.ListBox69.Location = New System.Drawing.Point(290, 136)
+        Me.ListBox69.Name = "ListBox69"
+        Me.ListBox69.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox69.TabIndex = 16
+        '
+        'RadioButton3
+        '
+        Me.RadioButton3.Location = New System.Drawing.Point(496, 136)
+        Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton3.TabIndex = 17
+        Me.RadioButton3.Text = "RadioButton3"
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.Location = New System.Drawing.Point(642, 136)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton4.TabIndex = 18
+        Me.RadioButton4.Text = "RadioButton4"
+        '
+        'Label115
+        '
+        Me.Label115.Location = New System.Drawing.Point(788, 136)
+        Me.Label115.Name = "Label115"
+        Me.Label115.Size = New System.Drawing.Size(120, 20)
+        Me.Label115.TabIndex = 19
+        Me.Label115.Text = "Label115"
+        '
+        'Label116
+        '
+        Me.Label116.Location = New System.Drawing.Point(8, 237)
+        Me.Label116.Name = "Label116"
+        Me.Label116.Size = New System.Drawing.Size(120, 20)
+        Me.Label116.TabIndex = 20
+        Me.Label116.Text = "Label116"
+        '
+        'Label71
+        '
+        Me.Label71.Location = New System.Drawing.Point(134, 237)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(120, 20)
+        Me.Label71.TabIndex = 21
+        Me.Label71.Text = "Label71"
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(260, 237)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(100, 26)
+        Me.Button4.TabIndex = 22
+        Me.Button4.Text = "Button4"
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(366, 237)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(100, 26)
+        Me.Button3.TabIndex = 23
+        Me.Button3.Text = "Button3"
+        '
+        'ListBox7
+        '
+        Me.ListBox7.Location = New System.Drawing.Point(472, 237)
+        Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox7.TabIndex = 24
+        '
+        'ListBox8
+        '
+        Me.ListBox8.Location = New System.Drawing.Point(678, 237)
+        Me.ListBox8.Name = "ListBox8"
+        Me.ListBox8.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox8.TabIndex = 25
+        '
+        'ProgressBar1
+        '
+        Me.ProgressBar1.Location = New System.Drawing.Point(8, 338)
+        Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
+        Me.ProgressBar1.TabIndex = 26
+        '
+        'GroupBox9
+        '
+        Me.GroupBox9.Controls.Add(Me.Label77)
+        Me.GroupBox9.Location = New System.Drawing.Point(230, 8)
+        Me.GroupBox9.Name = "GroupBox9"
+        Me.GroupBox9.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox9.TabIndex = 27
+        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Visible = False
+        '
+        'Label77
+        '
+        Me.Label77.Location = New System.Drawing.Point(8, 20)
+        Me.Label77.Name = "Label77"
+        Me.Label77.Size = New System.Drawing.Size(120, 20)
+        Me.Label77.TabIndex = 0
+        Me.Label77.Text = "Label77"
+        '
+        'Label75
+        '
+        Me.Label75.Location = New System.Drawing.Point(164, 338)
+        Me.Label75.Name = "Label75"
+        Me.Label75.Size = New System.Drawing.Size(120, 20)
+        Me.Label75.TabIndex = 28
+        Me.Label75.Text = "Label75"
+        '
+        'Button19
+        '
+        Me.Button19.Location = New System.Drawing.Point(290, 338)
+        Me.Button19.Name = "Button19"
+        Me.Button19.Size = New System.Drawing.Size(100, 26)
+        Me.Button19.TabIndex = 29
+        Me.Button19.Text = "Button19"
+        '
+        'Label76
+        '
+        Me.Label76.Location = New System.Drawing.Point(396, 338)
+        Me.Label76.Name = "Label76"
+        Me.Label76.Size = New System.Drawing.Size(120, 20)
+        Me.Label76.TabIndex = 30
+        Me.Label76.Text = "Label76"
+        '
+        'GroupBox10
+        '
+        Me.GroupBox10.Location = New System.Drawing.Point(372, 8)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.TabIndex = 31
+        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Visible = False
+        '
+        'Label25
+        '
+        Me.Label25.Location = New System.Drawing.Point(522, 338)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(120, 20)
+        Me.Label25.TabIndex = 32
+        Me.Label25.Text = "Label25"
+        '
+        'Label72
+        '
+        Me.Label72.Location = New System.Drawing.Point(648, 338)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(120, 20)
+        Me.Label72.TabIndex = 33
+        Me.Label72.Text = "Label72"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(774, 338)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 34
+        Me.Button1.Text = "Button1"
+        '
+        'Label73
+        '
+        Me.Label73.Location = New System.Drawing.Point(8, 370)
+        Me.Label73.Name = "Label73"
+        Me.Label73.Size = New System.Drawing.Size(120, 20)
+        Me.Label73.TabIndex = 35
+        Me.Label73.Text = "Label73"
+        '
+        'DomainUpDown1
+        '
+        Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
+        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 370)
+        Me.DomainUpDown1.Name = "DomainUpDown1"
+        Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
+        Me.DomainUpDown1.TabIndex = 36
+        '
+        'Label207
+        '
+        Me.Label207.Location = New System.Drawing.Point(260, 370)
+        Me.Label207.Name = "Label207"
+        Me.Label207.Size = New System.Drawing.Size(120, 20)
+        Me.Label207.TabIndex = 37
+        Me.Label207.Text = "Label207"
+        '
+        'Label78
+        '
+        Me.Label78.Location = New System.Drawing.Point(386, 370)
+        Me.Label78.Name = "Label78"
+        Me.Label78.Size = New System.Drawing.Size(120, 20)
+        Me.Label78.TabIndex = 38
+        Me.Label78.Text = ""
+        '
+        'Label79
+        '
+        Me.Label79.Location = New System.Drawing.Point(512, 370)
+        Me.Label79.Name = "Label79"
+        Me.Label79.Size = New System.Drawing.Size(120, 20)
+        Me.Label79.TabIndex = 39
+        Me.Label79.Text = "Label79"
+        '
+        'ComboBox4
+        '
+        Me.ComboBox4.Location = New System.Drawing.Point(638, 370)
+        Me.ComboBox4.Name = "ComboBox4"
+        Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox4.TabIndex = 40
+        '
+        'Label74
+        '
+        Me.Label74.Location = New System.Drawing.Point(794, 370)
+        Me.Label74.Name = "Label74"
+        Me.Label74.Size = New System.Drawing.Size(120, 20)
+        Me.Label74.TabIndex = 41
+        Me.Label74.Text = "Label74"
+        '
+        'GroupBox11
+        '
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Location = New System.Drawing.Point(8, 397)
+        Me.GroupBox11.Name = "GroupBox11"
+        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.TabIndex = 42
+        Me.GroupBox11.Text = "GroupBox11"
+        '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(8, 20)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 0
+        Me.Label81.Text = "Label81"
+        '
+        'Label80
+        '
+        Me.Label80.Location = New System.Drawing.Point(150, 397)
+        Me.Label80.Name = "Label80"
+        Me.Label80.Size = New System.Drawing.Size(120, 20)
+        Me.Label80.TabIndex = 43
+        Me.Label80.Text = "Label80"
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(276, 397)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(100, 26)
+        Me.Button2.TabIndex = 44
+        Me.Button2.Text = "Button2"
+        '
+        'Label82
+        '
+        Me.Label82.Location = New System.Drawing.Point(382, 397)
+        Me.Label82.Name = "Label82"
+        Me.Label82.Size = New System.Drawing.Size(120, 20)
+        Me.Label82.TabIndex = 45
+        Me.Label82.Text = "Label82"
+        '
+        'GroupBox12
+        '
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
+        Me.GroupBox12.Location = New System.Drawing.Point(578, 8)
+        Me.GroupBox12.Name = "GroupBox12"
+        Me.GroupBox12.Size = New System.Drawing.Size(262, 48)
+        Me.GroupBox12.TabIndex = 46
+        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Visible = False
+        '
+        'Label84
+        '
+        Me.Label84.Location = New System.Drawing.Point(8, 20)
+        Me.Label84.Name = "Label84"
+        Me.Label84.Size = New System.Drawing.Size(120, 20)
+        Me.Label84.TabIndex = 0
+        Me.Label84.Text = "Label84"
+        '
+        'Label85
+        '
+        Me.Label85.Location = New System.Drawing.Point(134, 20)
+        Me.Label85.Name = "Label85"
+        Me.Label85.Size = New System.Drawing.Size(120, 20)
+        Me.Label85.TabIndex = 1
+        Me.Label85.Text = "Label85"
+        '
+        'Label83
+        '
+        Me.Label83.Location = New System.Drawing.Point(508, 397)
+        Me.Label83.Name = "Label83"
+        Me.Label83.Size = New System.Drawing.Size(120, 20)
+        Me.Label83.TabIndex = 47
+        Me.Label83.Text = "Label83"
+        '
+        'Label86
+        '
+        Me.Label86.Location = New System.Drawing.Point(634, 397)
+        Me.Label86.Name = "Label86"
+        Me.Label86.Size = New System.Drawing.Size(120, 20)
+        Me.Label86.TabIndex = 48
+        Me.Label86.Text = "Label86"
+        '
+        'Button20
+        '
+        Me.Button20.Location = New System.Drawing.Point(760, 397)
+        Me.Button20.Name = "Button20"
+        Me.Button20.Size = New System.Drawing.Size(100, 26)
+        Me.Button20.TabIndex = 49
+        Me.Button20.Text = "Button20"
+        '
+        'Button21
+        '
+        Me.Button21.Location = New System.Drawing.Point(866, 397)
+        Me.Button21.Name = "Button21"
+        Me.Button21.Size = New System.Drawing.Size(100, 26)
+        Me.Button21.TabIndex = 50
+        Me.Button21.Text = "Button21"
+        '
+        'GroupBox13
+        '
+        Me.GroupBox13.Controls.Add(Me.Label88)
+        Me.GroupBox13.Controls.Add(Me.TextBox14)
+        Me.GroupBox13.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox13.Name = "GroupBox13"
+        Me.GroupBox13.Size = New System.Drawing.Size(292, 48)
+        Me.GroupBox13.TabIndex = 51
+        Me.GroupBox13.Text = "GroupBox13"
+        Me.GroupBox13.Visible = False
+        '
+        'Label88
+        '
+        Me.Label88.Location = New System.Drawing.Point(8, 20)
+        Me.Label88.Name = "Label88"
+        Me.Label88.Size = New System.Drawing.Size(120, 20)
+        Me.Label88.TabIndex = 0
+        Me.Label88.Text = "Label88"
+        '
+        'TextBox14
+        '
+        Me.TextBox14.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox14.Name = "TextBox14"
+        Me.TextBox14.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox14.TabIndex = 1
+        '
+        'ListBox11
+        '
+        Me.ListBox11.Location = New System.Drawing.Point(8, 557)
+        Me.ListBox11.Name = "ListBox11"
+        Me.ListBox11.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox11.TabIndex = 52
+        Me.ListBox11.Visible = False
+        '
+        'DateTimePicker2
+        '
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 451)
+        Me.DateTimePicker2.Name = "DateTimePicker2"
+        Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker2.TabIndex = 53
+        '
+        'Label87
+        '
+        Me.Label87.Location = New System.Drawing.Point(164, 451)
+        Me.Label87.Name = "Label87"
+        Me.Label87.Size = New System.Drawing.Size(120, 20)
+        Me.Label87.TabIndex = 54
+        Me.Label87.Text = "Label87"
+        '
+        'Label89
+        '
+        Me.Label89.Location = New System.Drawing.Point(290, 451)
+        Me.Label89.Name = "Label89"
+        Me.Label89.Size = New System.Drawing.Size(120, 20)
+        Me.Label89.TabIndex = 55
+        Me.Label89.Text = "Label89"
+        '
+        'Label90
+        '
+        Me.Label90.Location = New System.Drawing.Point(416, 451)
+        Me.Label90.Name = "Label90"
+        Me.Label90.Size = New System.Drawing.Size(120, 20)
+        Me.Label90.TabIndex = 56
+        Me.Label90.Text = "Label90"
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Location = New System.Drawing.Point(542, 451)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
+        Me.PictureBox2.TabIndex = 57
+        '
+        'ComboBox5
+        '
+        Me.ComboBox5.Location = New System.Drawing.Point(648, 451)
+        Me.ComboBox5.Name = "ComboBox5"
+        Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox5.TabIndex = 58
+        '
+        'Label91
+        '
+        Me.Label91.Location = New System.Drawing.Point(804, 451)
+        Me.Label91.Name = "Label91"
+        Me.Label91.Size = New System.Drawing.Size(120, 20)
+        Me.Label91.TabIndex = 59
+        Me.Label91.Text = "Label91"
+        '
+        'TextBox13
+        '
+        Me.TextBox13.Location = New System.Drawing.Point(8, 537)
+        Me.TextBox13.Name = "TextBox13"
+        Me.TextBox13.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox13.TabIndex = 60
+        '
+        'Label92
+        '
+        Me.Label92.Location = New System.Drawing.Point(164, 537)
+        Me.Label92.Name = "Label92"
+        Me.Label92.Size = New System.Drawing.Size(120, 20)
+        Me.Label92.TabIndex = 61
+        Me.Label92.Text = "Label92"
+        '
+        'DateTimePicker1
+        '
+        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 537)
+        Me.DateTimePicker1.Name = "DateTimePicker1"
+        Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker1.TabIndex = 62
+        '
+        'GroupBox23
+        '
+        Me.GroupBox23.Controls.Add(Me.Button52)
+        Me.GroupBox23.Location = New System.Drawing.Point(306, 8)
+        Me.GroupBox23.Name = "GroupBox23"
+        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.TabIndex = 63
+        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Visible = False
+        '
+        'Button52
+        '
+        Me.Button52.Location = New System.Drawing.Point(8, 20)
+        Me.Button52.Name = "Button52"
+        Me.Button52.Size = New System.Drawing.Size(100, 26)
+        Me.Button52.TabIndex = 0
+        Me.Button52.Text = "Button52"
+        '
+        'Button51
+        '
+        Me.Button51.Location = New System.Drawing.Point(446, 537)
+        Me.Button51.Name = "Button51"
+        Me.Button51.Size = New System.Drawing.Size(100, 26)
+        Me.Button51.TabIndex = 64
+        Me.Button51.Text = "Button51"
+        '
+        'Label218
+        '
+        Me.Label218.Location = New System.Drawing.Point(552, 537)
+        Me.Label218.Name = "Label218"
+        Me.Label218.Size = New System.Drawing.Size(120, 20)
+        Me.Label218.TabIndex = 65
+        Me.Label218.Text = "Label218"
+        '
+        'Label186
+        '
+        Me.Label186.Location = New System.Drawing.Point(678, 537)
+        Me.Label186.Name = "Label186"
+        Me.Label186.Size = New System.Drawing.Size(120, 20)
+        Me.Label186.TabIndex = 66
+        Me.Label186.Text = "Label186"
+        '
+        'Label185
+        '
+        Me.Label185.Location = New System.Drawing.Point(804, 537)
+        Me.Label185.Name = "Label185"
+        Me.Label185.Size = New System.Drawing.Size(120, 20)
+        Me.Label185.TabIndex = 67
+        Me.Label185.Text = "Label185"
+        '
+        'Label191
+        '
+        Me.Label191.Location = New System.Drawing.Point(8, 569)
+        Me.Label191.Name = "Label191"
+        Me.Label191.Size = New System.Drawing.Size(120, 20)
+        Me.Label191.TabIndex = 68
+        Me.Label191.Text = "Label191"
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.Location = New System.Drawing.Point(134, 569)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton1.TabIndex = 69
+        Me.RadioButton1.Text = "RadioButton1"
+        '
+        'ComboBox19
+        '
+        Me.ComboBox19.Location = New System.Drawing.Point(280, 569)
+        Me.ComboBox19.Name = "ComboBox19"
+        Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox19.TabIndex = 70
+        '
+        'Label47
+        '
+        Me.Label47.Location = New System.Drawing.Point(436, 569)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Size = New System.Drawing.Size(120, 20)
+        Me.Label47.TabIndex = 71
+        Me.Label47.Text = "Label47"
+        '
+        'Label46
+        '
+        Me.Label46.Location = New System.Drawing.Point(562, 569)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(120, 20)
+        Me.Label46.TabIndex = 72
+        Me.Label46.Text = "Label46"
+        '
+        'Label98
+        '
+        Me.Label98.Location = New System.Drawing.Point(688, 569)
+        Me.Label98.Name = "Label98"
+        Me.Label98.Size = New System.Drawing.Size(120, 20)
+        Me.Label98.TabIndex = 73
+        Me.Label98.Text = "Label98"
+        '
+        'Label95
+        '
+        Me.Label95.Location = New System.Drawing.Point(814, 569)
+        Me.Label95.Name = "Label95"
+        Me.Label95.Size = New System.Drawing.Size(120, 20)
+        Me.Label95.TabIndex = 74
+        Me.Label95.Text = "Label95"
+        '
+        'Label101
+        '
+        Me.Label101.Location = New System.Drawing.Point(8, 596)
+        Me.Label101.Name = "Label101"
+        Me.Label101.Size = New System.Drawing.Size(120, 20)
+        Me.Label101.TabIndex = 75
+        Me.Label101.Text = "Label101"
+        '
+        'Label102
+        '
+        Me.Label102.Location = New System.Drawing.Point(134, 596)
+        Me.Label102.Name = "Label102"
+        Me.Label102.Size = New System.Drawing.Size(120, 20)
+        Me.Label102.TabIndex = 76
+        Me.Label102.Text = "Label102"
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.Items.AddRange(New Object() {"آجل", "نقدي"})
+        Me.ComboBox1.Location = New System.Drawing.Point(260, 596)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox1.TabIndex = 77
+        '
+        'ListBox2
+        '
+        Me.ListBox2.Location = New System.Drawing.Point(698, 927)
+        Me.ListBox2.Name = "ListBox2"
+        Me.ListBox2.Size = New System.Drawing.Size(250, 120)
+        Me.ListBox2.TabIndex = 78
+        Me.ListBox2.Visible = False
+        '
+        'Label29
+        '
+        Me.Label29.Location = New System.Drawing.Point(416, 596)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(120, 20)
+        Me.Label29.TabIndex = 79
+        Me.Label29.Text = ""
+        '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(542, 596)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.TabIndex = 80
+        Me.Label28.Text = "Label28"
+        '
+        'TextBox7
+        '
+        Me.TextBox7.Location = New System.Drawing.Point(668, 596)
+        Me.TextBox7.Name = "TextBox7"
+        Me.TextBox7.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox7.TabIndex = 81
+        '
+        'Label27
+        '
+        Me.Label27.Location = New System.Drawing.Point(824, 596)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(120, 20)
+        Me.Label27.TabIndex = 82
+        Me.Label27.Text = "Label27"
+        '
+        'TextBox6
+        '
+        Me.TextBox6.Location = New System.Drawing.Point(8, 623)
+        Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox6.TabIndex = 83
+        '
+        'Label26
+        '
+        Me.Label26.Location = New System.Drawing.Point(164, 623)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(120, 20)
+        Me.Label26.TabIndex = 84
+        Me.Label26.Text = "Label26"
+        '
+        'Label24
+        '
+        Me.Label24.Location = New System.Drawing.Point(290, 623)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(120, 20)
+        Me.Label24.TabIndex = 85
+        Me.Label24.Text = ""
+        '
+        'Label23
+        '
+        Me.Label23.Location = New System.Drawing.Point(416, 623)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(120, 20)
+        Me.Label23.TabIndex = 86
+        Me.Label23.Text = ""
+        '
+        'Label22
+        '
+        Me.Label22.Location = New System.Drawing.Point(542, 623)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(120, 20)
+        Me.Label22.TabIndex = 87
+        Me.Label22.Text = ""
+        '
+        'Label21
+        '
+        Me.Label21.Location = New System.Drawing.Point(668, 623)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(120, 20)
+        Me.Label21.TabIndex = 88
+        Me.Label21.Text = "Label21"
+        '
+        'Label20
+        '
+        Me.Label20.Location = New System.Drawing.Point(794, 623)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(120, 20)
+        Me.Label20.TabIndex = 89
+        Me.Label20.Text = "Label20"
+        '
+        'Label19
+        '
+        Me.Label19.Location = New System.Drawing.Point(8, 649)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(120, 20)
+        Me.Label19.TabIndex = 90
+        Me.Label19.Text = "Label19"
+        '
+        'Label17
+        '
+        Me.Label17.Location = New System.Drawing.Point(134, 649)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(120, 20)
+        Me.Label17.TabIndex = 91
+        Me.Label17.Text = "Label17"
+        '
+        'Label16
+        '
+        Me.Label16.Location = New System.Drawing.Point(260, 649)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(120, 20)
+        Me.Label16.TabIndex = 92
+        Me.Label16.Text = "Label16"
+        '
+        'Label15
+        '
+        Me.Label15.Location = New System.Drawing.Point(386, 649)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(120, 20)
+        Me.Label15.TabIndex = 93
+        Me.Label15.Text = "Label15"
+        '
+        'Label14
+        '
+        Me.Label14.Location = New System.Drawing.Point(512, 649)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(120, 20)
+        Me.Label14.TabIndex = 94
+        Me.Label14.Text = "Label14"
+        '
+        'Label13
+        '
+        Me.Label13.Location = New System.Drawing.Point(638, 649)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(120, 20)
+        Me.Label13.TabIndex = 95
+        Me.Label13.Text = "Label13"
+        '
+        'Label18
+        '
+        Me.Label18.Location = New System.Drawing.Point(764, 649)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(120, 20)
+        Me.Label18.TabIndex = 96
+        Me.Label18.Text = "Label18"
+        '
+        'Label12
+        '
+        Me.Label12.Location = New System.Drawing.Point(8, 675)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(120, 20)
+        Me.Label12.TabIndex = 97
+        Me.Label12.Text = "Label12"
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(134, 675)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(120, 20)
+        Me.Label11.TabIndex = 98
+        Me.Label11.Text = "Label11"
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(260, 675)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(120, 20)
+        Me.Label10.TabIndex = 99
+        Me.Label10.Text = "Label10"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(386, 675)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(120, 20)
+        Me.Label9.TabIndex = 100
+        Me.Label9.Text = "Label9"
+        '
+        'DataGrid1
+        '
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 701)
+        Me.DataGrid1.Name = "DataGrid1"
+        Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
+        Me.DataGrid1.TabIndex = 101
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(774, 701)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(120, 20)
+        Me.Label8.TabIndex = 102
+        Me.Label8.Text = "Label8"
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(8, 907)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(120, 20)
+        Me.Label7.TabIndex = 103
+        Me.Label7.Text = "Label7"
+        '
+        'TextBox4
+        '
+        Me.TextBox4.Location = New System.Drawing.Point(134, 907)
+        Me.TextBox4.Name = "TextBox4"
+        Me.TextBox4.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox4.TabIndex = 104
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(290, 907)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(120, 20)
+        Me.Label6.TabIndex = 105
+        Me.Label6.Text = "Label6"
+        '
+        'TextBox3
+        '
+        Me.TextBox3.Location = New System.Drawing.Point(416, 907)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox3.TabIndex = 106
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(572, 907)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(120, 20)
+        Me.Label5.TabIndex = 107
+        Me.Label5.Text = "Label5"
+        '
+        'TextBox2
+        '
+        Me.TextBox2.Location = New System.Drawing.Point(698, 907)
+        Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox2.TabIndex = 108
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(854, 907)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(120, 20)
+        Me.Label4.TabIndex = 109
+        Me.Label4.Text = "Label4"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Location = New System.Drawing.Point(8, 933)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox1.TabIndex = 110
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(164, 933)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(120, 20)
+        Me.Label3.TabIndex = 111
+        Me.Label3.Text = "Label3"
+        '
+        'ListBox3
+        '
+        Me.ListBox3.Location = New System.Drawing.Point(290, 933)
+        Me.ListBox3.Name = "ListBox3"
+        Me.ListBox3.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox3.TabIndex = 112
+        '
+        'TextBox5
+        '
+        Me.TextBox5.Location = New System.Drawing.Point(496, 933)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox5.TabIndex = 113
+        '
+        'TextBox8
+        '
+        Me.TextBox8.Location = New System.Drawing.Point(652, 933)
+        Me.TextBox8.Name = "TextBox8"
+        Me.TextBox8.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox8.TabIndex = 114
+        '
+        'Label30
+        '
+        Me.Label30.Location = New System.Drawing.Point(808, 933)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(120, 20)
+        Me.Label30.TabIndex = 115
+        Me.Label30.Text = "Label30"
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 1034)
+        Me.ComboBox2.Name = "ComboBox2"
+        Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox2.TabIndex = 116
+        '
+        'ListBox4
+        '
+        Me.ListBox4.Location = New System.Drawing.Point(164, 1034)
+        Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox4.TabIndex = 117
+        '
+        'ListBox6
+        '
+        Me.ListBox6.Location = New System.Drawing.Point(370, 1034)
+        Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox6.TabIndex = 118
+        '
+        'MainMenu1
+        '
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem2, Me.MenuItem4, Me.MenuItem5, Me.MenuItem6, Me.MenuItem3, Me.MenuItem7, Me.MenuItem37})
+        '
+        'MenuItem1
+        '
+        Me.MenuItem1.Index = 0
+        Me.MenuItem1.Text = "MenuItem1"
+        '
+        'MenuItem2
+        '
+        Me.MenuItem2.Index = 1
+        Me.MenuItem2.Text = "MenuItem2"
+        '
+        'MenuItem4
+        '
+        Me.MenuItem4.Index = 2
+        Me.MenuItem4.Text = "MenuItem4"
+        '
+        'MenuItem5
+        '
+        Me.MenuItem5.Index = 3
+        Me.MenuItem5.Text = "MenuItem5"
+        '
+        'MenuItem6
+        '
+        Me.MenuItem6.Index = 4
+        Me.MenuItem6.Text = "MenuItem6"
+        '
+        'MenuItem3
+        '
+        Me.MenuItem3.Index = 5
+        Me.MenuItem3.Text = "MenuItem3"
+        '
+        'MenuItem7
+        '
+        Me.MenuItem7.Index = 6
+        Me.MenuItem7.Text = "MenuItem7"
+        '
+        'MenuItem37
+        '
+        Me.MenuItem37.Index = 7
+        Me.MenuItem37.Text = "MenuItem37"
+        '
+        'Label44
+        '
+        Me.Label44.Location = New System.Drawing.Point(576, 1034)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(120, 20)
+        Me.Label44.TabIndex = 119
+        Me.Label44.Text = "Label44"
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(702, 1034)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(120, 20)
+        Me.Label1.TabIndex = 120
+        Me.Label1.Text = "Label1"
+        '
+        'Label48
+        '
+        Me.Label48.Location = New System.Drawing.Point(828, 1034)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(120, 20)
+        Me.Label48.TabIndex = 121
+        Me.Label48.Text = ""
+        '
+        'Label49
+        '
+        Me.Label49.Location = New System.Drawing.Point(8, 1135)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(120, 20)
+        Me.Label49.TabIndex = 122
+        Me.Label49.Text = "Label49"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(134, 1135)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(120, 20)
+        Me.Label2.TabIndex = 123
+        Me.Label2.Text = ""
+        '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(260, 1135)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(120, 20)
+        Me.Label45.TabIndex = 124
+        Me.Label45.Text = "Label45"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Location = New System.Drawing.Point(386, 1135)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox1.TabIndex = 125
+        Me.GroupBox1.Text = "GroupBox1"
+        '
+        'ListBox5
+        '
+        Me.ListBox5.Location = New System.Drawing.Point(592, 1135)
+        Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox5.TabIndex = 126
+        '
+        'ComboBox3
+        '
+        Me.ComboBox3.Location = New System.Drawing.Point(798, 1135)
+        Me.ComboBox3.Name = "ComboBox3"
+        Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox3.TabIndex = 127
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(8, 1236)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(120, 20)
+        Me.Label34.TabIndex = 128
+        Me.Label34.Text = "Label34"
+        '
+        'TextBox9
+        '
+        Me.TextBox9.Location = New System.Drawing.Point(134, 1236)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox9.TabIndex = 129
+        '
+        'Label51
+        '
+        Me.Label51.Location = New System.Drawing.Point(290, 1236)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(120, 20)
+        Me.Label51.TabIndex = 130
+        Me.Label51.Text = "Label51"
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(416, 1236)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(120, 20)
+        Me.Label36.TabIndex = 131
+        Me.Label36.Text = "Label36"
+        '
+        'Label35
+        '
+        Me.Label35.Location = New System.Drawing.Point(542, 1236)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(120, 20)
+        Me.Label35.TabIndex = 132
+        Me.Label35.Text = "Label35"
+        '
+        'Label56
+        '
+        Me.Label56.Location = New System.Drawing.Point(668, 1236)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.TabIndex = 133
+        Me.Label56.Text = "Label56"
+        '
+        'TextBox11
+        '
+        Me.TextBox11.Location = New System.Drawing.Point(794, 1236)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox11.TabIndex = 134
+        '
+        'Label57
+        '
+        Me.Label57.Location = New System.Drawing.Point(8, 1262)
+        Me.Label57.Name = "Label57"
+        Me.Label57.Size = New System.Drawing.Size(120, 20)
+        Me.Label57.TabIndex = 135
+        Me.Label57.Text = "Label57"
+        '
+        'TextBox12
+        '
+        Me.TextBox12.Location = New System.Drawing.Point(134, 1262)
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox12.TabIndex = 136
+        '
+        'Label58
+        '
+        Me.Label58.Location = New System.Drawing.Point(290, 1262)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(120, 20)
+        Me.Label58.TabIndex = 137
+        Me.Label58.Text = "Label58"
+        '
+        'Label59
+        '
+        Me.Label59.Location = New System.Drawing.Point(416, 1262)
+        Me.Label59.Name = "Label59"
+        Me.Label59.Size = New System.Drawing.Size(120, 20)
+        Me.Label59.TabIndex = 138
+        Me.Label59.Text = "Label59"
+        '
+        'Button16
+        '
+        Me.Button16.Location = New System.Drawing.Point(542, 1262)
+        Me.Button16.Name = "Button16"
+        Me.Button16.Size = New System.Drawing.Size(100, 26)
+        Me.Button16.TabIndex = 139
+        Me.Button16.Text = "Button16"
+        '
+        'Button15
+        '
+        Me.Button15.Location = New System.Drawing.Point(648, 1262)
+        Me.Button15.Name = "Button15"
+        Me.Button15.Size = New System.Drawing.Size(100, 26)
+        Me.Button15.TabIndex = 140
+        Me.Button15.Text = "Button15"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Location = New System.Drawing.Point(428, 8)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox2.TabIndex = 141
+        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Visible = False
+        '
+        'Label40
+        '
+        Me.Label40.Location = New System.Drawing.Point(754, 1262)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(120, 20)
+        Me.Label40.TabIndex = 142
+        Me.Label40.Text = "Label40"
+        '
+        'Label39
+        '
+        Me.Label39.Location = New System.Drawing.Point(8, 1294)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(120, 20)
+        Me.Label39.TabIndex = 143
+        Me.Label39.Text = "Label39"
+        '
+        'Label38
+        '
+        Me.Label38.Location = New System.Drawing.Point(134, 1294)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(120, 20)
+        Me.Label38.TabIndex = 144
+        Me.Label38.Text = ""
+        '
+        'Label50
+        '
+        Me.Label50.Location = New System.Drawing.Point(260, 1294)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(120, 20)
+        Me.Label50.TabIndex = 145
+        Me.Label50.Text = "Label50"
+        '
+        'Button18
+        '
+        Me.Button18.Location = New System.Drawing.Point(386, 1294)
+        Me.Button18.Name = "Button18"
+        Me.Button18.Size = New System.Drawing.Size(100, 26)
+        Me.Button18.TabIndex = 146
+        Me.Button18.Text = "Button18"
+        '
+        'Button17
+        '
+        Me.Button17.Location = New System.Drawing.Point(492, 1294)
+        Me.Button17.Name = "Button17"
+        Me.Button17.Size = New System.Drawing.Size(100, 26)
+        Me.Button17.TabIndex = 147
+        Me.Button17.Text = "Button17"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.ListBox1)
+        Me.GroupBox3.Controls.Add(Me.ComboBox6)
+        Me.GroupBox3.Controls.Add(Me.ListBox9)
+        Me.GroupBox3.Controls.Add(Me.ListBox10)
+        Me.GroupBox3.Controls.Add(Me.TextBox10)
+        Me.GroupBox3.Location = New System.Drawing.Point(634, 8)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(216, 277)
+        Me.GroupBox3.TabIndex = 148
+        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Visible = False
+        '
+        'ComboBox6
+        '
+        Me.ComboBox6.Location = New System.Drawing.Point(8, 20)
+        Me.ComboBox6.Name = "ComboBox6"
+        Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox6.TabIndex = 0
+        '
+        'ListBox9
+        '
+        Me.ListBox9.Location = New System.Drawing.Point(8, 47)
+        Me.ListBox9.Name = "ListBox9"
+        Me.ListBox9.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox9.TabIndex = 1
+        '
+        'ListBox10
+        '
+        Me.ListBox10.Location = New System.Drawing.Point(8, 148)
+        Me.ListBox10.Name = "ListBox10"
+        Me.ListBox10.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox10.TabIndex = 2
+        '
+        'TextBox10
+        '
+        Me.TextBox10.Location = New System.Drawing.Point(8, 249)
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox10.TabIndex = 3
+        '
+        'ListBox1
+        '
+        Me.ListBox1.Location = New System.Drawing.Point(8, 20)
+        Me.ListBox1.Name = "ListBox1"
+        Me.ListBox1.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox1.TabIndex = 4
+        Me.ListBox1.Visible = False
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(598, 1294)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 149
+        Me.Label43.Text = "Label43"
+        '
+        'Label41
+        '
+        Me.Label41.Location = New System.Drawing.Point(724, 1294)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(120, 20)
+        Me.Label41.TabIndex = 150
+        Me.Label41.Text = "Label41"
+        '
+        'Label42
+        '
+        Me.Label42.Location = New System.Drawing.Point(850, 1294)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(120, 20)
+        Me.Label42.TabIndex = 151
+        Me.Label42.Text = "Label42"
+        '
+        'Label31
+        '
+        Me.Label31.Location = New System.Drawing.Point(8, 1326)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(120, 20)
+        Me.Label31.TabIndex = 152
+        Me.Label31.Text = "Label31"
+        '
+        'Button14
+        '
+        Me.Button14.Location = New System.Drawing.Point(134, 1326)
+        Me.Button14.Name = "Button14"
+        Me.Button14.Size = New System.Drawing.Size(100, 26)
+        Me.Button14.TabIndex = 153
+        Me.Button14.Text = "Button14"
+        '
+        'Button13
+        '
+        Me.Button13.Location = New System.Drawing.Point(240, 1326)
+        Me.Button13.Name = "Button13"
+        Me.Button13.Size = New System.Drawing.Size(100, 26)
+        Me.Button13.TabIndex = 154
+        Me.Button13.Text = "Button13"
+        '
+        'Button12
+        '
+        Me.Button12.Location = New System.Drawing.Point(346, 1326)
+        Me.Button12.Name = "Button12"
+        Me.Button12.Size = New System.Drawing.Size(100, 26)
+        Me.Button12.TabIndex = 155
+        Me.Button12.Text = "Button12"
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Location = New System.Drawing.Point(452, 1326)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 156
+        Me.GroupBox4.Text = "GroupBox4"
+        '
+        'Label32
+        '
+        Me.Label32.Location = New System.Drawing.Point(658, 1326)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(120, 20)
+        Me.Label32.TabIndex = 157
+        Me.Label32.Text = "Label32"
+        '
+        'Label33
+        '
+        Me.Label33.Location = New System.Drawing.Point(784, 1326)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(120, 20)
+        Me.Label33.TabIndex = 158
+        Me.Label33.Text = "Label33"
+        '
+        'Label37
+        '
+        Me.Label37.Location = New System.Drawing.Point(8, 1392)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.TabIndex = 159
+        Me.Label37.Text = "Label37"
+        '
+        'Button11
+        '
+        Me.Button11.Location = New System.Drawing.Point(134, 1392)
+        Me.Button11.Name = "Button11"
+        Me.Button11.Size = New System.Drawing.Size(100, 26)
+        Me.Button11.TabIndex = 160
+        Me.Button11.Text = "Button11"
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.Label53)
+        Me.GroupBox5.Controls.Add(Me.Button10)
+        Me.GroupBox5.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox5.TabIndex = 161
+        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Visible = False
+        '
+        'Label53
+        '
+        Me.Label53.Location = New System.Drawing.Point(8, 20)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(120, 20)
+        Me.Label53.TabIndex = 0
+        Me.Label53.Text = ""
+        '
+        'Button10
+        '
+        Me.Button10.Location = New System.Drawing.Point(134, 20)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(100, 26)
+        Me.Button10.TabIndex = 1
+        Me.Button10.Text = "Button10"
+        '
+        'Label52
+        '
+        Me.Label52.Location = New System.Drawing.Point(240, 1392)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(120, 20)
+        Me.Label52.TabIndex = 162
+        Me.Label52.Text = "Label52"
+        '
+        'Label54
+        '
+        Me.Label54.Location = New System.Drawing.Point(366, 1392)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(120, 20)
+        Me.Label54.TabIndex = 163
+        Me.Label54.Text = "Label54"
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.Controls.Add(Me.Label55)
+        Me.GroupBox6.Location = New System.Drawing.Point(256, 8)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox6.TabIndex = 164
+        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Visible = False
+        '
+        'Label55
+        '
+        Me.Label55.Location = New System.Drawing.Point(8, 20)
+        Me.Label55.Name = "Label55"
+        Me.Label55.Size = New System.Drawing.Size(120, 20)
+        Me.Label55.TabIndex = 0
+        Me.Label55.Text = "Label55"
+        '
+        'Label60
+        '
+        Me.Label60.Location = New System.Drawing.Point(492, 1392)
+        Me.Label60.Name = "Label60"
+        Me.Label60.Size = New System.Drawing.Size(120, 20)
+        Me.Label60.TabIndex = 165
+        Me.Label60.Text = "Label60"
+        '
+        'Label61
+        '
+        Me.Label61.Location = New System.Drawing.Point(618, 1392)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(120, 20)
+        Me.Label61.TabIndex = 166
+        Me.Label61.Text = "Label61"
+        '
+        'Label62
+        '
+        Me.Label62.Location = New System.Drawing.Point(744, 1392)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Size = New System.Drawing.Size(120, 20)
+        Me.Label62.TabIndex = 167
+        Me.Label62.Text = "Label62"
+        '
+        'Button9
+        '
+        Me.Button9.Location = New System.Drawing.Point(870, 1392)
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(100, 26)
+        Me.Button9.TabIndex = 168
+        Me.Button9.Text = "Button9"
+        '
+        'Button8
+        '
+        Me.Button8.Location = New System.Drawing.Point(8, 1424)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(100, 26)
+        Me.Button8.TabIndex = 169
+        Me.Button8.Text = "Button8"
+        '
+        'GroupBox7
+        '
+        Me.GroupBox7.Controls.Add(Me.Label64)
+        Me.GroupBox7.Controls.Add(Me.Label65)
+        Me.GroupBox7.Location = New System.Drawing.Point(398, 8)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(262, 48)
+        Me.GroupBox7.TabIndex = 170
+        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Visible = False
+        '
+        'Label64
+        '
+        Me.Label64.Location = New System.Drawing.Point(8, 20)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(120, 20)
+        Me.Label64.TabIndex = 0
+        Me.Label64.Text = "Label64"
+        '
+        'Label65
+        '
+        Me.Label65.Location = New System.Drawing.Point(134, 20)
+        Me.Label65.Name = "Label65"
+        Me.Label65.Size = New System.Drawing.Size(120, 20)
+        Me.Label65.TabIndex = 1
+        Me.Label65.Text = "Label65"
+        '
+        'Label63
+        '
+        Me.Label63.Location = New System.Drawing.Point(114, 1424)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(120, 20)
+        Me.Label63.TabIndex = 171
+        Me.Label63.Text = "Label63"
+        '
+        'Label66
+        '
+        Me.Label66.Location = New System.Drawing.Point(240, 1424)
+        Me.Label66.Name = "Label66"
+        Me.Label66.Size = New System.Drawing.Size(120, 20)
+        Me.Label66.TabIndex = 172
+        Me.Label66.Text = "Label66"
+        '
+        'Label67
+        '
+        Me.Label67.Location = New System.Drawing.Point(366, 1424)
+        Me.Label67.Name = "Label67"
+        Me.Label67.Size = New System.Drawing.Size(120, 20)
+        Me.Label67.TabIndex = 173
+        Me.Label67.Text = "Label67"
+        '
+        'Button7
+        '
+        Me.Button7.Location = New System.Drawing.Point(492, 1424)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(100, 26)
+        Me.Button7.TabIndex = 174
+        Me.Button7.Text = "Button7"
+        '
+        'Button6
+        '
+        Me.Button6.Location = New System.Drawing.Point(598, 1424)
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(100, 26)
+        Me.Button6.TabIndex = 175
+        Me.Button6.Text = "Button6"
+        '
+        'Button5
+        '
+        Me.Button5.Location = New System.Drawing.Point(704, 1424)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(100, 26)
+        Me.Button5.TabIndex = 176
+        Me.Button5.Text = "Button5"
+        '
+        'GroupBox8
+        '
+        Me.GroupBox8.Location = New System.Drawing.Point(8, 1456)
+        Me.GroupBox8.Name = "GroupBox8"
+        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.TabIndex = 177
+        Me.GroupBox8.Text = "GroupBox8"
+        '
+        'Label68
+        '
+        Me.Label68.Location = New System.Drawing.Point(214, 1456)
+        Me.Label68.Name = "Label68"
+        Me.Label68.Size = New System.Drawing.Size(120, 20)
+        Me.Label68.TabIndex = 178
+        Me.Label68.Text = "Label68"
+        '
+        'Label69
+        '
+        Me.Label69.Location = New System.Drawing.Point(340, 1456)
+        Me.Label69.Name = "Label69"
+        Me.Label69.Size = New System.Drawing.Size(120, 20)
+        Me.Label69.TabIndex = 179
+        Me.Label69.Text = "Label69"
+        '
+        'Label70
+        '
+        Me.Label70.Location = New System.Drawing.Point(466, 1456)
+        Me.Label70.Name = "Label70"
+        Me.Label70.Size = New System.Drawing.Size(120, 20)
+        Me.Label70.TabIndex = 180
+        Me.Label70.Text = "Label70"
+        '
+        'ToolTip1
+        '
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'Form12
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.Controls.Add(Me.GroupBox14)
+        Me.Controls.Add(Me.GroupBox9)
+        Me.Controls.Add(Me.GroupBox10)
+        Me.Controls.Add(Me.GroupBox12)
+        Me.Controls.Add(Me.GroupBox13)
+        Me.Controls.Add(Me.ListBox11)
+        Me.Controls.Add(Me.GroupBox23)
+        Me.Controls.Add(Me.ListBox2)
+        Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.GroupBox5)
+        Me.Controls.Add(Me.GroupBox6)
+        Me.Controls.Add(Me.GroupBox7)
+        Me.Controls.Add(Me.Label93)
+        Me.Controls.Add(Me.TextBox15)
+        Me.Controls.Add(Me.Label94)
+        Me.Controls.Add(Me.Button22)
+        Me.Controls.Add(Me.Button23)
+        Me.Controls.Add(Me.ListBox13)
+        Me.Controls.Add(Me.Label96)
+        Me.Controls.Add(Me.Label97)
+        Me.Controls.Add(Me.ComboBox8)
+        Me.Controls.Add(Me.Label99)
+        Me.Controls.Add(Me.ComboBox9)
+        Me.Controls.Add(Me.Label100)
+        Me.Controls.Add(Me.ComboBox7)
+        Me.Controls.Add(Me.ComboBox10)
+        Me.Controls.Add(Me.Label139)
+        Me.Controls.Add(Me.ListBox69)
+        Me.Controls.Add(Me.RadioButton3)
+        Me.Controls.Add(Me.RadioButton4)
+        Me.Controls.Add(Me.Label115)
+        Me.Controls.Add(Me.Label116)
+        Me.Controls.Add(Me.Label71)
+        Me.Controls.Add(Me.Button4)
+        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.ListBox7)
+        Me.Controls.Add(Me.ListBox8)
+        Me.Controls.Add(Me.ProgressBar1)
+        Me.Controls.Add(Me.Label75)
+        Me.Controls.Add(Me.Button19)
+        Me.Controls.Add(Me.Label76)
+        Me.Controls.Add(Me.Label25)
+        Me.Controls.Add(Me.Label72)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Label73)
+        Me.Controls.Add(Me.DomainUpDown1)
+        Me.Controls.Add(Me.Label207)
+        Me.Controls.Add(Me.Label78)
+        Me.Controls.Add(Me.Label79)
+        Me.Controls.Add(Me.ComboBox4)
+        Me.Controls.Add(Me.Label74)
+        Me.Controls.Add(Me.GroupBox11)
+        Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Label82)
+        Me.Controls.Add(Me.Label83)
+        Me.Controls.Add(Me.Label86)
+        Me.Controls.Add(Me.Button20)
+        Me.Controls.Add(Me.Button21)
+        Me.Controls.Add(Me.DateTimePicker2)
+        Me.Controls.Add(Me.Label87)
+        Me.Controls.Add(Me.Label89)
+        Me.Controls.Add(Me.Label90)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.ComboBox5)
+        Me.Controls.Add(Me.Label91)
+        Me.Controls.Add(Me.TextBox13)
+        Me.Controls.Add(Me.Label92)
+        Me.Controls.Add(Me.DateTimePicker1)
+        Me.Controls.Add(Me.Button51)
+        Me.Controls.Add(Me.Label218)
+        Me.Controls.Add(Me.Label186)
+        Me.Controls.Add(Me.Label185)
+        Me.Controls.Add(Me.Label191)
+        Me.Controls.Add(Me.RadioButton1)
+        Me.Controls.Add(Me.ComboBox19)
+        Me.Controls.Add(Me.Label47)
+        Me.Controls.Add(Me.Label46)
+        Me.Controls.Add(Me.Label98)
+        Me.Controls.Add(Me.Label95)
+        Me.Controls.Add(Me.Label101)
+        Me.Controls.Add(Me.Label102)
+        Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.Label29)
+        Me.Controls.Add(Me.Label28)
+        Me.Controls.Add(Me.TextBox7)
+        Me.Controls.Add(Me.Label27)
+        Me.Controls.Add(Me.TextBox6)
+        Me.Controls.Add(Me.Label26)
+        Me.Controls.Add(Me.Label24)
+        Me.Controls.Add(Me.Label23)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.Label19)
+        Me.Controls.Add(Me.Label17)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.Label18)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.DataGrid1)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.TextBox4)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.ListBox3)
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.TextBox8)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.ComboBox2)
+        Me.Controls.Add(Me.ListBox4)
+        Me.Controls.Add(Me.ListBox6)
+        Me.Controls.Add(Me.Label44)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label48)
+        Me.Controls.Add(Me.Label49)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label45)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.ListBox5)
+        Me.Controls.Add(Me.ComboBox3)
+        Me.Controls.Add(Me.Label34)
+        Me.Controls.Add(Me.TextBox9)
+        Me.Controls.Add(Me.Label51)
+        Me.Controls.Add(Me.Label36)
+        Me.Controls.Add(Me.Label35)
+        Me.Controls.Add(Me.Label56)
+        Me.Controls.Add(Me.TextBox11)
+        Me.Controls.Add(Me.Label57)
+        Me.Controls.Add(Me.TextBox12)
+        Me.Controls.Add(Me.Label58)
+        Me.Controls.Add(Me.Label59)
+        Me.Controls.Add(Me.Button16)
+        Me.Controls.Add(Me.Button15)
+        Me.Controls.Add(Me.Label40)
+        Me.Controls.Add(Me.Label39)
+        Me.Controls.Add(Me.Label38)
+        Me.Controls.Add(Me.Label50)
+        Me.Controls.Add(Me.Button18)
+        Me.Controls.Add(Me.Button17)
+        Me.Controls.Add(Me.Label43)
+        Me.Controls.Add(Me.Label41)
+        Me.Controls.Add(Me.Label42)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Button14)
+        Me.Controls.Add(Me.Button13)
+        Me.Controls.Add(Me.Button12)
+        Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.Label32)
+        Me.Controls.Add(Me.Label33)
+        Me.Controls.Add(Me.Label37)
+        Me.Controls.Add(Me.Button11)
+        Me.Controls.Add(Me.Label52)
+        Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label60)
+        Me.Controls.Add(Me.Label61)
+        Me.Controls.Add(Me.Label62)
+        Me.Controls.Add(Me.Button9)
+        Me.Controls.Add(Me.Button8)
+        Me.Controls.Add(Me.Label63)
+        Me.Controls.Add(Me.Label66)
+        Me.Controls.Add(Me.Label67)
+        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.Button6)
+        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.GroupBox8)
+        Me.Controls.Add(Me.Label68)
+        Me.Controls.Add(Me.Label69)
+        Me.Controls.Add(Me.Label70)
+        Me.Menu = Me.MainMenu1
+        Me.Name = "Form12"
+        Me.Text = "مرتجع مشتريات"
+        Me.GroupBox8.ResumeLayout(False)
+        Me.GroupBox8.PerformLayout()
+        Me.GroupBox7.ResumeLayout(False)
+        Me.GroupBox7.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox23.ResumeLayout(False)
+        Me.GroupBox23.PerformLayout()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox13.ResumeLayout(False)
+        Me.GroupBox13.PerformLayout()
+        Me.GroupBox12.ResumeLayout(False)
+        Me.GroupBox12.PerformLayout()
+        Me.GroupBox11.ResumeLayout(False)
+        Me.GroupBox11.PerformLayout()
+        Me.GroupBox10.ResumeLayout(False)
+        Me.GroupBox10.PerformLayout()
+        Me.GroupBox9.ResumeLayout(False)
+        Me.GroupBox9.PerformLayout()
+        Me.GroupBox14.ResumeLayout(False)
+        Me.GroupBox14.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
 End Class
