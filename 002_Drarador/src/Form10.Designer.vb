@@ -137,8 +137,6 @@ Partial Class Form10
         Me.Label34 = New System.Windows.Forms.Label()
         Me.TextBox21 = New System.Windows.Forms.TextBox()
         Me.Panel4 = New System.Windows.Forms.Panel()
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.RadioButton9 = New System.Windows.Forms.RadioButton()
         Me.RadioButton10 = New System.Windows.Forms.RadioButton()
         Me.TextBox22 = New System.Windows.Forms.TextBox()
@@ -178,17 +176,21 @@ Partial Class Form10
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
+        Me.Panel6 = New System.Windows.Forms.Panel()
         Me.RadioButton5 = New System.Windows.Forms.RadioButton()
         Me.RadioButton6 = New System.Windows.Forms.RadioButton()
         Me.Panel3.SuspendLayout()
         Me.Panel4.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
         Me.Panel5.SuspendLayout()
+        Me.Panel6.SuspendLayout()
         Me.SuspendLayout()
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(310, 362)
+        Me.ListBox2.Location = New System.Drawing.Point(8, 362)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 0
@@ -196,7 +198,7 @@ Partial Class Form10
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(466, 362)
+        Me.ListBox4.Location = New System.Drawing.Point(164, 362)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(250, 120)
         Me.ListBox4.TabIndex = 1
@@ -204,7 +206,7 @@ Partial Class Form10
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(8, 415)
+        Me.ListBox1.Location = New System.Drawing.Point(612, 389)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(250, 120)
         Me.ListBox1.TabIndex = 2
@@ -586,136 +588,120 @@ Partial Class Form10
         '
         'Panel4
         '
-        Me.Panel4.Controls.Add(Me.RadioButton4)
-        Me.Panel4.Controls.Add(Me.RadioButton3)
+        Me.Panel4.Controls.Add(Me.RadioButton9)
+        Me.Panel4.Controls.Add(Me.RadioButton10)
         Me.Panel4.Location = New System.Drawing.Point(290, 251)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(298, 32)
         Me.Panel4.TabIndex = 50
         '
-        'RadioButton4
-        '
-        Me.RadioButton4.Location = New System.Drawing.Point(6, 6)
-        Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 0
-        Me.RadioButton4.Text = "RadioButton4"
-        '
-        'RadioButton3
-        '
-        Me.RadioButton3.Location = New System.Drawing.Point(152, 6)
-        Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 1
-        Me.RadioButton3.Text = "RadioButton3"
-        '
         'RadioButton9
         '
-        Me.RadioButton9.Location = New System.Drawing.Point(594, 251)
+        Me.RadioButton9.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton9.TabIndex = 51
+        Me.RadioButton9.TabIndex = 0
         Me.RadioButton9.Text = "RadioButton9"
         '
         'RadioButton10
         '
-        Me.RadioButton10.Location = New System.Drawing.Point(740, 251)
+        Me.RadioButton10.Location = New System.Drawing.Point(152, 6)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton10.TabIndex = 52
+        Me.RadioButton10.TabIndex = 1
         Me.RadioButton10.Text = "RadioButton10"
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(8, 289)
+        Me.TextBox22.Location = New System.Drawing.Point(594, 251)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox22.TabIndex = 53
+        Me.TextBox22.TabIndex = 51
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(164, 289)
+        Me.Label36.Location = New System.Drawing.Point(750, 251)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 54
+        Me.Label36.TabIndex = 52
         Me.Label36.Text = "Label36"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(290, 289)
+        Me.Label37.Location = New System.Drawing.Point(8, 289)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 55
+        Me.Label37.TabIndex = 53
         Me.Label37.Text = "Label37"
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(8, 309)
+        Me.ListBox6.Location = New System.Drawing.Point(594, 271)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox6.TabIndex = 56
+        Me.ListBox6.TabIndex = 54
         Me.ListBox6.Visible = False
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(416, 289)
+        Me.CheckBox1.Location = New System.Drawing.Point(134, 289)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox1.TabIndex = 57
+        Me.CheckBox1.TabIndex = 55
         Me.CheckBox1.Text = "CheckBox1"
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(562, 289)
+        Me.CheckBox2.Location = New System.Drawing.Point(280, 289)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 58
+        Me.CheckBox2.TabIndex = 56
         Me.CheckBox2.Text = "CheckBox2"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(708, 289)
+        Me.TextBox1.Location = New System.Drawing.Point(426, 289)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 59
+        Me.TextBox1.TabIndex = 57
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 315)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(582, 289)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 60
+        Me.DateTimePicker1.TabIndex = 58
         '
         'CheckBox4
         '
-        Me.CheckBox4.Location = New System.Drawing.Point(164, 315)
+        Me.CheckBox4.Location = New System.Drawing.Point(738, 289)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox4.TabIndex = 61
+        Me.CheckBox4.TabIndex = 59
         Me.CheckBox4.Text = "CheckBox4"
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(310, 315)
+        Me.CheckBox3.Location = New System.Drawing.Point(8, 315)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox3.TabIndex = 62
+        Me.CheckBox3.TabIndex = 60
         Me.CheckBox3.Text = "CheckBox3"
         '
         'CheckBox5
         '
-        Me.CheckBox5.Location = New System.Drawing.Point(456, 315)
+        Me.CheckBox5.Location = New System.Drawing.Point(154, 315)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox5.TabIndex = 63
+        Me.CheckBox5.TabIndex = 61
         Me.CheckBox5.Text = "CheckBox5"
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(602, 315)
+        Me.CheckBox6.Location = New System.Drawing.Point(300, 315)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox6.TabIndex = 64
+        Me.CheckBox6.TabIndex = 62
         Me.CheckBox6.Text = "CheckBox6"
         '
         'ToolStrip1
@@ -724,7 +710,7 @@ Partial Class Form10
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 65
+        Me.ToolStrip1.TabIndex = 63
         '
         'ToolStripLabel1
         '
@@ -743,160 +729,185 @@ Partial Class Form10
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(748, 315)
+        Me.ComboBox3.Location = New System.Drawing.Point(446, 315)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 66
+        Me.ComboBox3.TabIndex = 64
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(8, 342)
+        Me.TextBox2.Location = New System.Drawing.Point(602, 315)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 67
+        Me.TextBox2.TabIndex = 65
         '
         'CheckBox7
         '
-        Me.CheckBox7.Location = New System.Drawing.Point(164, 342)
+        Me.CheckBox7.Location = New System.Drawing.Point(758, 315)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox7.TabIndex = 68
+        Me.CheckBox7.TabIndex = 66
         Me.CheckBox7.Text = "CheckBox7"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(310, 342)
+        Me.TextBox3.Location = New System.Drawing.Point(8, 342)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 69
+        Me.TextBox3.TabIndex = 67
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(466, 342)
+        Me.TextBox4.Location = New System.Drawing.Point(164, 342)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 70
+        Me.TextBox4.TabIndex = 68
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(622, 342)
+        Me.ComboBox1.Location = New System.Drawing.Point(320, 342)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 71
+        Me.ComboBox1.TabIndex = 69
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(778, 342)
+        Me.TextBox5.Location = New System.Drawing.Point(476, 342)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 72
+        Me.TextBox5.TabIndex = 70
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 369)
+        Me.TextBox6.Location = New System.Drawing.Point(632, 342)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 73
+        Me.TextBox6.TabIndex = 71
         '
         'CheckBox8
         '
-        Me.CheckBox8.Location = New System.Drawing.Point(164, 369)
+        Me.CheckBox8.Location = New System.Drawing.Point(788, 342)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox8.TabIndex = 74
+        Me.CheckBox8.TabIndex = 72
         Me.CheckBox8.Text = "CheckBox8"
         '
         'CheckBox9
         '
-        Me.CheckBox9.Location = New System.Drawing.Point(310, 369)
+        Me.CheckBox9.Location = New System.Drawing.Point(8, 369)
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox9.TabIndex = 75
+        Me.CheckBox9.TabIndex = 73
         Me.CheckBox9.Text = "CheckBox9"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(456, 369)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(154, 369)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 76
+        Me.DateTimePicker2.TabIndex = 74
         '
         'CheckBox10
         '
-        Me.CheckBox10.Location = New System.Drawing.Point(612, 369)
+        Me.CheckBox10.Location = New System.Drawing.Point(310, 369)
         Me.CheckBox10.Name = "CheckBox10"
         Me.CheckBox10.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox10.TabIndex = 77
+        Me.CheckBox10.TabIndex = 75
         Me.CheckBox10.Text = "CheckBox10"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(758, 369)
+        Me.TextBox7.Location = New System.Drawing.Point(456, 369)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 78
+        Me.TextBox7.TabIndex = 76
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(8, 395)
+        Me.TextBox8.Location = New System.Drawing.Point(612, 369)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 79
+        Me.TextBox8.TabIndex = 77
         '
         'DateTimePicker3
         '
-        Me.DateTimePicker3.Location = New System.Drawing.Point(164, 395)
+        Me.DateTimePicker3.Location = New System.Drawing.Point(768, 369)
         Me.DateTimePicker3.Name = "DateTimePicker3"
         Me.DateTimePicker3.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker3.TabIndex = 80
+        Me.DateTimePicker3.TabIndex = 78
         '
         'DateTimePicker4
         '
-        Me.DateTimePicker4.Location = New System.Drawing.Point(320, 395)
+        Me.DateTimePicker4.Location = New System.Drawing.Point(8, 395)
         Me.DateTimePicker4.Name = "DateTimePicker4"
         Me.DateTimePicker4.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker4.TabIndex = 81
+        Me.DateTimePicker4.TabIndex = 79
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(476, 395)
+        Me.Button1.Location = New System.Drawing.Point(164, 395)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 82
+        Me.Button1.TabIndex = 80
         Me.Button1.Text = "Button1"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(582, 395)
+        Me.Label5.Location = New System.Drawing.Point(270, 395)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 83
+        Me.Label5.TabIndex = 81
         Me.Label5.Text = "Label5"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(708, 395)
+        Me.Label10.Location = New System.Drawing.Point(396, 395)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 84
+        Me.Label10.TabIndex = 82
         Me.Label10.Text = "Label10"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(834, 395)
+        Me.Label11.Location = New System.Drawing.Point(522, 395)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 85
+        Me.Label11.TabIndex = 83
         Me.Label11.Text = "Label11"
         '
         'Panel5
         '
-        Me.Panel5.Controls.Add(Me.RadioButton5)
-        Me.Panel5.Controls.Add(Me.RadioButton6)
-        Me.Panel5.Location = New System.Drawing.Point(8, 427)
+        Me.Panel5.Controls.Add(Me.RadioButton4)
+        Me.Panel5.Controls.Add(Me.RadioButton3)
+        Me.Panel5.Location = New System.Drawing.Point(648, 395)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 32)
-        Me.Panel5.TabIndex = 86
+        Me.Panel5.TabIndex = 84
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton4.TabIndex = 0
+        Me.RadioButton4.Text = "RadioButton4"
+        '
+        'RadioButton3
+        '
+        Me.RadioButton3.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton3.TabIndex = 1
+        Me.RadioButton3.Text = "RadioButton3"
+        '
+        'Panel6
+        '
+        Me.Panel6.Controls.Add(Me.RadioButton5)
+        Me.Panel6.Controls.Add(Me.RadioButton6)
+        Me.Panel6.Location = New System.Drawing.Point(8, 433)
+        Me.Panel6.Name = "Panel6"
+        Me.Panel6.Size = New System.Drawing.Size(298, 32)
+        Me.Panel6.TabIndex = 85
         '
         'RadioButton5
         '
@@ -919,7 +930,7 @@ Partial Class Form10
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 475)
+        Me.ClientSize = New System.Drawing.Size(990, 481)
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox1)
@@ -972,8 +983,6 @@ Partial Class Form10
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.TextBox21)
         Me.Controls.Add(Me.Panel4)
-        Me.Controls.Add(Me.RadioButton9)
-        Me.Controls.Add(Me.RadioButton10)
         Me.Controls.Add(Me.TextBox22)
         Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label37)
@@ -1006,9 +1015,12 @@ Partial Class Form10
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.Panel6)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "Form10"
         Me.Text = "خيارات الملف"
+        Me.Panel6.ResumeLayout(False)
+        Me.Panel6.PerformLayout()
         Me.Panel5.ResumeLayout(False)
         Me.Panel5.PerformLayout()
         Me.ToolStrip1.ResumeLayout(False)
@@ -1029,4 +1041,5 @@ Partial Class Form10
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
 End Class

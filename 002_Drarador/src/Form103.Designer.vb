@@ -329,7 +329,6 @@ Partial Class Form103
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn43 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn44 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -367,6 +366,7 @@ Partial Class Form103
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.Label32 = New System.Windows.Forms.Label()
         Me.ComboBox15 = New System.Windows.Forms.ComboBox()
@@ -1659,7 +1659,7 @@ Partial Class Form103
         Me.ListView7.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4})
         Me.ListView7.FullRowSelect = True
         Me.ListView7.HideSelection = False
-        Me.ListView7.Location = New System.Drawing.Point(134, 1812)
+        Me.ListView7.Location = New System.Drawing.Point(240, 1817)
         Me.ListView7.Name = "ListView7"
         Me.ListView7.Size = New System.Drawing.Size(450, 150)
         Me.ListView7.TabIndex = 62
@@ -2312,10 +2312,9 @@ Partial Class Form103
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(8, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
         Me.Panel3.TabIndex = 115
         Me.Panel3.Visible = False
         '
@@ -2333,14 +2332,6 @@ Partial Class Form103
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 38)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
         '
         'DataGridView2
         '
@@ -2561,126 +2552,134 @@ Partial Class Form103
         Me.Label74.TabIndex = 126
         Me.Label74.Text = "Label74"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(260, 1465)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 127
+        Me.Button1.Text = "Button1"
+        '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 1465)
+        Me.Label40.Location = New System.Drawing.Point(366, 1465)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 127
+        Me.Label40.TabIndex = 128
         Me.Label40.Text = "Label40"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(386, 1465)
+        Me.Label32.Location = New System.Drawing.Point(492, 1465)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 128
+        Me.Label32.TabIndex = 129
         Me.Label32.Text = "Label32"
         '
         'ComboBox15
         '
-        Me.ComboBox15.Location = New System.Drawing.Point(512, 1465)
+        Me.ComboBox15.Location = New System.Drawing.Point(618, 1465)
         Me.ComboBox15.Name = "ComboBox15"
         Me.ComboBox15.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox15.TabIndex = 129
+        Me.ComboBox15.TabIndex = 130
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(668, 1465)
+        Me.Label15.Location = New System.Drawing.Point(774, 1465)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 130
+        Me.Label15.TabIndex = 131
         Me.Label15.Text = "Label15"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(794, 1465)
+        Me.Label94.Location = New System.Drawing.Point(8, 1497)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 131
+        Me.Label94.TabIndex = 132
         Me.Label94.Text = "Label94"
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(8, 1492)
+        Me.TextBox28.Location = New System.Drawing.Point(134, 1497)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox28.TabIndex = 132
+        Me.TextBox28.TabIndex = 133
         '
         'ComboBox21
         '
         Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات", "مبيعات ضريبية الى منشأة", "مبيعات ضريبية الى فرد"})
-        Me.ComboBox21.Location = New System.Drawing.Point(164, 1492)
+        Me.ComboBox21.Location = New System.Drawing.Point(290, 1497)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox21.TabIndex = 133
+        Me.ComboBox21.TabIndex = 134
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(320, 1492)
+        Me.Label16.Location = New System.Drawing.Point(446, 1497)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 134
+        Me.Label16.TabIndex = 135
         Me.Label16.Text = "Label16"
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(446, 1492)
+        Me.TextBox30.Location = New System.Drawing.Point(572, 1497)
         Me.TextBox30.Name = "TextBox30"
         Me.TextBox30.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox30.TabIndex = 135
+        Me.TextBox30.TabIndex = 136
         '
         'TextBox37
         '
-        Me.TextBox37.Location = New System.Drawing.Point(602, 1492)
+        Me.TextBox37.Location = New System.Drawing.Point(728, 1497)
         Me.TextBox37.Name = "TextBox37"
         Me.TextBox37.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox37.TabIndex = 136
+        Me.TextBox37.TabIndex = 137
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(758, 1492)
+        Me.Label95.Location = New System.Drawing.Point(8, 1524)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 137
+        Me.Label95.TabIndex = 138
         Me.Label95.Text = ""
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(8, 1519)
+        Me.TextBox38.Location = New System.Drawing.Point(134, 1524)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox38.TabIndex = 138
+        Me.TextBox38.TabIndex = 139
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(164, 1519)
+        Me.Label96.Location = New System.Drawing.Point(290, 1524)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
-        Me.Label96.TabIndex = 139
+        Me.Label96.TabIndex = 140
         Me.Label96.Text = ""
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(290, 1519)
+        Me.TextBox39.Location = New System.Drawing.Point(416, 1524)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox39.TabIndex = 140
+        Me.TextBox39.TabIndex = 141
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(446, 1519)
+        Me.Label98.Location = New System.Drawing.Point(572, 1524)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 141
+        Me.Label98.TabIndex = 142
         Me.Label98.Text = ""
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(572, 1519)
+        Me.Label100.Location = New System.Drawing.Point(698, 1524)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
-        Me.Label100.TabIndex = 142
+        Me.Label100.TabIndex = 143
         Me.Label100.Text = ""
         '
         'DataGridViewTextBoxColumn48
@@ -2690,258 +2689,258 @@ Partial Class Form103
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(698, 1519)
+        Me.PictureBox3.Location = New System.Drawing.Point(824, 1524)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox3.TabIndex = 143
+        Me.PictureBox3.TabIndex = 144
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(804, 1519)
+        Me.Button14.Location = New System.Drawing.Point(8, 1610)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 144
+        Me.Button14.TabIndex = 145
         Me.Button14.Text = "Button14"
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(8, 1605)
+        Me.PictureBox4.Location = New System.Drawing.Point(114, 1610)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox4.TabIndex = 145
+        Me.PictureBox4.TabIndex = 146
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(114, 1605)
+        Me.PictureBox5.Location = New System.Drawing.Point(220, 1610)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox5.TabIndex = 146
+        Me.PictureBox5.TabIndex = 147
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(220, 1605)
+        Me.Button16.Location = New System.Drawing.Point(326, 1610)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 147
+        Me.Button16.TabIndex = 148
         Me.Button16.Text = "Button16"
         '
         'PictureBox6
         '
-        Me.PictureBox6.Location = New System.Drawing.Point(326, 1605)
+        Me.PictureBox6.Location = New System.Drawing.Point(432, 1610)
         Me.PictureBox6.Name = "PictureBox6"
         Me.PictureBox6.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox6.TabIndex = 148
+        Me.PictureBox6.TabIndex = 149
         '
         'Label107
         '
-        Me.Label107.Location = New System.Drawing.Point(432, 1605)
+        Me.Label107.Location = New System.Drawing.Point(538, 1610)
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
-        Me.Label107.TabIndex = 149
+        Me.Label107.TabIndex = 150
         Me.Label107.Text = "Label107"
         '
         'Label106
         '
-        Me.Label106.Location = New System.Drawing.Point(558, 1605)
+        Me.Label106.Location = New System.Drawing.Point(664, 1610)
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
-        Me.Label106.TabIndex = 150
+        Me.Label106.TabIndex = 151
         Me.Label106.Text = "Label106"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(684, 1605)
+        Me.Label26.Location = New System.Drawing.Point(790, 1610)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 151
+        Me.Label26.TabIndex = 152
         Me.Label26.Text = ""
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(810, 1605)
+        Me.Label104.Location = New System.Drawing.Point(8, 1696)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
-        Me.Label104.TabIndex = 152
+        Me.Label104.TabIndex = 153
         Me.Label104.Text = "Label104"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(8, 1691)
+        Me.TextBox40.Location = New System.Drawing.Point(134, 1696)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 153
+        Me.TextBox40.TabIndex = 154
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(164, 1691)
+        Me.TextBox41.Location = New System.Drawing.Point(290, 1696)
         Me.TextBox41.Name = "TextBox41"
         Me.TextBox41.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox41.TabIndex = 154
+        Me.TextBox41.TabIndex = 155
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(320, 1691)
+        Me.TextBox6.Location = New System.Drawing.Point(446, 1696)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 155
+        Me.TextBox6.TabIndex = 156
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(476, 1691)
+        Me.ListBox1.Location = New System.Drawing.Point(602, 1696)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 156
+        Me.ListBox1.TabIndex = 157
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(682, 1691)
+        Me.TextBox42.Location = New System.Drawing.Point(808, 1696)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox42.TabIndex = 157
+        Me.TextBox42.TabIndex = 158
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(838, 1691)
+        Me.PictureBox7.Location = New System.Drawing.Point(8, 1797)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 158
+        Me.PictureBox7.TabIndex = 159
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 1792)
+        Me.Label17.Location = New System.Drawing.Point(114, 1797)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 159
+        Me.Label17.TabIndex = 160
         Me.Label17.Text = "Label17"
         '
         'TextBox44
         '
-        Me.TextBox44.Location = New System.Drawing.Point(134, 1792)
+        Me.TextBox44.Location = New System.Drawing.Point(240, 1797)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox44.TabIndex = 160
+        Me.TextBox44.TabIndex = 161
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 1792)
+        Me.Label14.Location = New System.Drawing.Point(396, 1797)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 161
+        Me.Label14.TabIndex = 162
         Me.Label14.Text = "Label14"
         '
         'TextBox43
         '
-        Me.TextBox43.Location = New System.Drawing.Point(416, 1792)
+        Me.TextBox43.Location = New System.Drawing.Point(522, 1797)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox43.TabIndex = 162
+        Me.TextBox43.TabIndex = 163
         '
         'ButtonX2
         '
-        Me.ButtonX2.Location = New System.Drawing.Point(572, 1792)
+        Me.ButtonX2.Location = New System.Drawing.Point(678, 1797)
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX2.TabIndex = 163
+        Me.ButtonX2.TabIndex = 164
         Me.ButtonX2.Text = "ButtonX2"
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(678, 1792)
+        Me.PictureBox9.Location = New System.Drawing.Point(784, 1797)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 164
+        Me.PictureBox9.TabIndex = 165
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(784, 1792)
+        Me.TextBox45.Location = New System.Drawing.Point(8, 1883)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox45.TabIndex = 165
+        Me.TextBox45.TabIndex = 166
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(8, 1878)
+        Me.PictureBox8.Location = New System.Drawing.Point(164, 1883)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 166
+        Me.PictureBox8.TabIndex = 167
         '
         'Label108
         '
-        Me.Label108.Location = New System.Drawing.Point(114, 1878)
+        Me.Label108.Location = New System.Drawing.Point(270, 1883)
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(120, 20)
-        Me.Label108.TabIndex = 167
+        Me.Label108.TabIndex = 168
         Me.Label108.Text = ""
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(240, 1878)
+        Me.Label61.Location = New System.Drawing.Point(396, 1883)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 168
+        Me.Label61.TabIndex = 169
         Me.Label61.Text = ""
         '
         'Label105
         '
-        Me.Label105.Location = New System.Drawing.Point(366, 1878)
+        Me.Label105.Location = New System.Drawing.Point(522, 1883)
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
-        Me.Label105.TabIndex = 169
+        Me.Label105.TabIndex = 170
         Me.Label105.Text = "Label105"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(492, 1878)
+        Me.Label34.Location = New System.Drawing.Point(648, 1883)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 170
+        Me.Label34.TabIndex = 171
         Me.Label34.Text = ""
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(618, 1878)
+        Me.Label47.Location = New System.Drawing.Point(774, 1883)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 171
+        Me.Label47.TabIndex = 172
         Me.Label47.Text = "Label47"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(744, 1878)
+        Me.Label23.Location = New System.Drawing.Point(8, 1969)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 172
+        Me.Label23.TabIndex = 173
         Me.Label23.Text = "Label23"
         '
         'TextBox46
         '
-        Me.TextBox46.Location = New System.Drawing.Point(8, 1964)
+        Me.TextBox46.Location = New System.Drawing.Point(134, 1969)
         Me.TextBox46.Name = "TextBox46"
         Me.TextBox46.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox46.TabIndex = 173
+        Me.TextBox46.TabIndex = 174
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(164, 1964)
+        Me.Label33.Location = New System.Drawing.Point(290, 1969)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 174
+        Me.Label33.TabIndex = 175
         Me.Label33.Text = "Label33"
         '
         'Label109
         '
-        Me.Label109.Location = New System.Drawing.Point(290, 1964)
+        Me.Label109.Location = New System.Drawing.Point(416, 1969)
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
-        Me.Label109.TabIndex = 175
+        Me.Label109.TabIndex = 176
         Me.Label109.Text = "Label109"
         '
         'ComboBox22
         '
-        Me.ComboBox22.Location = New System.Drawing.Point(416, 1964)
+        Me.ComboBox22.Location = New System.Drawing.Point(542, 1969)
         Me.ComboBox22.Name = "ComboBox22"
         Me.ComboBox22.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox22.TabIndex = 176
+        Me.ComboBox22.TabIndex = 177
         '
         'GroupPanel1
         '
@@ -2949,7 +2948,7 @@ Partial Class Form103
         Me.GroupPanel1.Location = New System.Drawing.Point(282, 83)
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
-        Me.GroupPanel1.TabIndex = 177
+        Me.GroupPanel1.TabIndex = 178
         Me.GroupPanel1.Text = "GroupPanel1"
         Me.GroupPanel1.Visible = False
         '
@@ -2963,89 +2962,89 @@ Partial Class Form103
         '
         'ComboBox23
         '
-        Me.ComboBox23.Location = New System.Drawing.Point(572, 1964)
+        Me.ComboBox23.Location = New System.Drawing.Point(698, 1969)
         Me.ComboBox23.Name = "ComboBox23"
         Me.ComboBox23.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox23.TabIndex = 178
+        Me.ComboBox23.TabIndex = 179
         '
         'TextBox47
         '
-        Me.TextBox47.Location = New System.Drawing.Point(728, 1964)
+        Me.TextBox47.Location = New System.Drawing.Point(8, 1996)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox47.TabIndex = 179
+        Me.TextBox47.TabIndex = 180
         '
         'Label110
         '
-        Me.Label110.Location = New System.Drawing.Point(8, 1991)
+        Me.Label110.Location = New System.Drawing.Point(164, 1996)
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
-        Me.Label110.TabIndex = 180
+        Me.Label110.TabIndex = 181
         Me.Label110.Text = "Label110"
         '
         'TextBox48
         '
-        Me.TextBox48.Location = New System.Drawing.Point(134, 1991)
+        Me.TextBox48.Location = New System.Drawing.Point(290, 1996)
         Me.TextBox48.Name = "TextBox48"
         Me.TextBox48.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox48.TabIndex = 181
+        Me.TextBox48.TabIndex = 182
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 1991)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(446, 1996)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 182
+        Me.DateTimePicker1.TabIndex = 183
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(446, 1991)
+        Me.TextBox17.Location = New System.Drawing.Point(602, 1996)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox17.TabIndex = 183
+        Me.TextBox17.TabIndex = 184
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(602, 1991)
+        Me.ListBox6.Location = New System.Drawing.Point(758, 1996)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 184
+        Me.ListBox6.TabIndex = 185
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(8, 2092)
+        Me.ListBox5.Location = New System.Drawing.Point(8, 2097)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 185
+        Me.ListBox5.TabIndex = 186
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(214, 2092)
+        Me.ListBox7.Location = New System.Drawing.Point(214, 2097)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 186
+        Me.ListBox7.TabIndex = 187
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(420, 2092)
+        Me.Label12.Location = New System.Drawing.Point(420, 2097)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 187
+        Me.Label12.TabIndex = 188
         Me.Label12.Text = ""
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(546, 2092)
+        Me.ComboBox6.Location = New System.Drawing.Point(546, 2097)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 188
+        Me.ComboBox6.TabIndex = 189
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(702, 2092)
+        Me.Label13.Location = New System.Drawing.Point(702, 2097)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 189
+        Me.Label13.TabIndex = 190
         Me.Label13.Text = "Label13"
         '
         'Panel1
@@ -3053,7 +3052,7 @@ Partial Class Form103
         Me.Panel1.Location = New System.Drawing.Point(400, 83)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 190
+        Me.Panel1.TabIndex = 191
         Me.Panel1.Visible = False
         '
         'DataGridView1
@@ -3061,10 +3060,10 @@ Partial Class Form103
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column2, Me.Column11, Me.Column18, Me.Column10, Me.Column3, Me.Column4, Me.Column7, Me.Column8, Me.Column19, Me.Column1, Me.Column29, Me.Column55, Me.Column6, Me.Column20, Me.Column24, Me.Column26, Me.Column27, Me.Column28, Me.Column60, Me.Column62, Me.Column68, Me.Column69, Me.Column63, Me.Column64, Me.Column65, Me.Column66, Me.Column67, Me.Column12, Me.Column13, Me.Column44, Me.Column15, Me.Column25, Me.Column21, Me.Column56, Me.Column22, Me.Column23, Me.Column14, Me.Column5, Me.Column9, Me.Column17, Me.Column57, Me.Column43, Me.Column49, Me.Column61, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.CalendarColumn1, Me.Column16})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 2193)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 2198)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 191
+        Me.DataGridView1.TabIndex = 192
         '
         'Column2
         '
@@ -3358,55 +3357,55 @@ Partial Class Form103
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 2193)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 2198)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 192
+        Me.TextBox3.TabIndex = 193
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(8, 2399)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 2404)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 193
+        Me.TextBox5.TabIndex = 194
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(164, 2399)
+        Me.Label21.Location = New System.Drawing.Point(164, 2404)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 194
+        Me.Label21.TabIndex = 195
         Me.Label21.Text = "Label21"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 2399)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 2404)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 195
+        Me.DateTimePicker2.TabIndex = 196
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(446, 2399)
+        Me.Button4.Location = New System.Drawing.Point(446, 2404)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 196
+        Me.Button4.TabIndex = 197
         Me.Button4.Text = "Button4"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(552, 2399)
+        Me.Label25.Location = New System.Drawing.Point(552, 2404)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 197
+        Me.Label25.TabIndex = 198
         Me.Label25.Text = ""
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(678, 2399)
+        Me.Button5.Location = New System.Drawing.Point(678, 2404)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 198
+        Me.Button5.TabIndex = 199
         Me.Button5.Text = "Button5"
         '
         'GroupBox22
@@ -3415,7 +3414,7 @@ Partial Class Form103
         Me.GroupBox22.Location = New System.Drawing.Point(606, 83)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox22.TabIndex = 199
+        Me.GroupBox22.TabIndex = 200
         Me.GroupBox22.Text = "GroupBox22"
         Me.GroupBox22.Visible = False
         '
@@ -3435,7 +3434,7 @@ Partial Class Form103
         Me.ListView2.Location = New System.Drawing.Point(8, 83)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 200
+        Me.ListView2.TabIndex = 201
         Me.ListView2.Visible = False
         '
         'ColumnHeader9
@@ -3460,10 +3459,10 @@ Partial Class Form103
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(784, 2399)
+        Me.Button8.Location = New System.Drawing.Point(784, 2404)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 201
+        Me.Button8.TabIndex = 202
         Me.Button8.Text = "Button8"
         '
         'ListView3
@@ -3474,7 +3473,7 @@ Partial Class Form103
         Me.ListView3.Location = New System.Drawing.Point(464, 83)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
-        Me.ListView3.TabIndex = 202
+        Me.ListView3.TabIndex = 203
         Me.ListView3.Visible = False
         '
         'ColumnHeader13
@@ -3484,17 +3483,17 @@ Partial Class Form103
         '
         'TextBox50
         '
-        Me.TextBox50.Location = New System.Drawing.Point(8, 2431)
+        Me.TextBox50.Location = New System.Drawing.Point(8, 2436)
         Me.TextBox50.Name = "TextBox50"
         Me.TextBox50.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox50.TabIndex = 203
+        Me.TextBox50.TabIndex = 204
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(164, 2431)
+        Me.Label73.Location = New System.Drawing.Point(164, 2436)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 204
+        Me.Label73.TabIndex = 205
         Me.Label73.Text = "Label73"
         '
         'Panel5
@@ -3502,10 +3501,10 @@ Partial Class Form103
         Me.Panel5.Controls.Add(Me.RadioButton8)
         Me.Panel5.Controls.Add(Me.RadioButton7)
         Me.Panel5.Controls.Add(Me.RadioButton6)
-        Me.Panel5.Location = New System.Drawing.Point(290, 2431)
+        Me.Panel5.Location = New System.Drawing.Point(290, 2436)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 58)
-        Me.Panel5.TabIndex = 205
+        Me.Panel5.TabIndex = 206
         '
         'RadioButton8
         '
@@ -3533,312 +3532,312 @@ Partial Class Form103
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(594, 2431)
+        Me.ComboBox1.Location = New System.Drawing.Point(594, 2436)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 206
+        Me.ComboBox1.TabIndex = 207
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(386, 2541)
+        Me.ListBox2.Location = New System.Drawing.Point(386, 2546)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 207
+        Me.ListBox2.TabIndex = 208
         Me.ListBox2.Visible = False
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(750, 2431)
+        Me.Label29.Location = New System.Drawing.Point(750, 2436)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 208
+        Me.Label29.TabIndex = 209
         Me.Label29.Text = ""
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 2495)
+        Me.Label28.Location = New System.Drawing.Point(8, 2500)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 209
+        Me.Label28.TabIndex = 210
         Me.Label28.Text = "Label28"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(134, 2495)
+        Me.TextBox7.Location = New System.Drawing.Point(134, 2500)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 210
+        Me.TextBox7.TabIndex = 211
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(290, 2495)
+        Me.Label27.Location = New System.Drawing.Point(290, 2500)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 211
+        Me.Label27.TabIndex = 212
         Me.Label27.Text = "Label27"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(416, 2495)
+        Me.Label22.Location = New System.Drawing.Point(416, 2500)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 212
+        Me.Label22.TabIndex = 213
         Me.Label22.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(542, 2495)
+        Me.Label20.Location = New System.Drawing.Point(542, 2500)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 213
+        Me.Label20.TabIndex = 214
         Me.Label20.Text = "Label20"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(668, 2495)
+        Me.Label19.Location = New System.Drawing.Point(668, 2500)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 214
+        Me.Label19.TabIndex = 215
         Me.Label19.Text = "Label19"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(794, 2495)
+        Me.Label8.Location = New System.Drawing.Point(794, 2500)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 215
+        Me.Label8.TabIndex = 216
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(8, 2521)
+        Me.Label7.Location = New System.Drawing.Point(8, 2526)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 216
+        Me.Label7.TabIndex = 217
         Me.Label7.Text = "Label7"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(134, 2521)
+        Me.Label6.Location = New System.Drawing.Point(134, 2526)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 217
+        Me.Label6.TabIndex = 218
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(260, 2521)
+        Me.Label5.Location = New System.Drawing.Point(260, 2526)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 218
+        Me.Label5.TabIndex = 219
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(386, 2521)
+        Me.TextBox2.Location = New System.Drawing.Point(386, 2526)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 219
+        Me.TextBox2.TabIndex = 220
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(542, 2521)
+        Me.Label4.Location = New System.Drawing.Point(542, 2526)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 220
+        Me.Label4.TabIndex = 221
         Me.Label4.Text = "Label4"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(668, 2521)
+        Me.TextBox8.Location = New System.Drawing.Point(668, 2526)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 221
+        Me.TextBox8.TabIndex = 222
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(824, 2521)
+        Me.Label30.Location = New System.Drawing.Point(824, 2526)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 222
+        Me.Label30.TabIndex = 223
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 2547)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 2552)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 223
+        Me.ComboBox2.TabIndex = 224
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(164, 2547)
+        Me.ListBox4.Location = New System.Drawing.Point(164, 2552)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 224
+        Me.ListBox4.TabIndex = 225
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(370, 2547)
+        Me.Label2.Location = New System.Drawing.Point(370, 2552)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 225
+        Me.Label2.TabIndex = 226
         Me.Label2.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(496, 2547)
+        Me.Label45.Location = New System.Drawing.Point(496, 2552)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 226
+        Me.Label45.TabIndex = 227
         Me.Label45.Text = "Label45"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(622, 2547)
+        Me.Label1.Location = New System.Drawing.Point(622, 2552)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 227
+        Me.Label1.TabIndex = 228
         Me.Label1.Text = "Label1"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(748, 2547)
+        Me.Label48.Location = New System.Drawing.Point(748, 2552)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 228
+        Me.Label48.TabIndex = 229
         Me.Label48.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(8, 2648)
+        Me.Label49.Location = New System.Drawing.Point(8, 2653)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 229
+        Me.Label49.TabIndex = 230
         Me.Label49.Text = "Label49"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 2648)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 2653)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 230
+        Me.DomainUpDown1.TabIndex = 231
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(260, 2648)
+        Me.Label207.Location = New System.Drawing.Point(260, 2653)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 231
+        Me.Label207.TabIndex = 232
         Me.Label207.Text = "Label207"
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(386, 2648)
+        Me.ComboBox4.Location = New System.Drawing.Point(386, 2653)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 232
+        Me.ComboBox4.TabIndex = 233
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(542, 2648)
+        Me.Label80.Location = New System.Drawing.Point(542, 2653)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 233
+        Me.Label80.TabIndex = 234
         Me.Label80.Text = "Label80"
         '
         'ListBox13
         '
-        Me.ListBox13.Location = New System.Drawing.Point(668, 2648)
+        Me.ListBox13.Location = New System.Drawing.Point(668, 2653)
         Me.ListBox13.Name = "ListBox13"
         Me.ListBox13.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox13.TabIndex = 234
+        Me.ListBox13.TabIndex = 235
         '
         'ComboBox9
         '
-        Me.ComboBox9.Location = New System.Drawing.Point(8, 2749)
+        Me.ComboBox9.Location = New System.Drawing.Point(8, 2754)
         Me.ComboBox9.Name = "ComboBox9"
         Me.ComboBox9.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox9.TabIndex = 235
+        Me.ComboBox9.TabIndex = 236
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(164, 2749)
+        Me.Label69.Location = New System.Drawing.Point(164, 2754)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 236
+        Me.Label69.TabIndex = 237
         Me.Label69.Text = ""
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(290, 2749)
+        Me.Label72.Location = New System.Drawing.Point(290, 2754)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 237
+        Me.Label72.TabIndex = 238
         Me.Label72.Text = ""
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(416, 2749)
+        Me.Label216.Location = New System.Drawing.Point(416, 2754)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(120, 20)
-        Me.Label216.TabIndex = 238
+        Me.Label216.TabIndex = 239
         Me.Label216.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(542, 2749)
+        Me.Label11.Location = New System.Drawing.Point(542, 2754)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 239
+        Me.Label11.TabIndex = 240
         Me.Label11.Text = "Label11"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(668, 2749)
+        Me.ListBox3.Location = New System.Drawing.Point(668, 2754)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 240
+        Me.ListBox3.TabIndex = 241
         '
         'ToolStrip1
         '
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 241
+        Me.ToolStrip1.TabIndex = 242
         '
         'ToolStrip2
         '
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 50)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip2.TabIndex = 242
+        Me.ToolStrip2.TabIndex = 243
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(8, 2850)
+        Me.Label46.Location = New System.Drawing.Point(8, 2855)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 243
+        Me.Label46.TabIndex = 244
         Me.Label46.Text = "Label46"
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(134, 2850)
+        Me.Label9.Location = New System.Drawing.Point(134, 2855)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 244
+        Me.Label9.TabIndex = 245
         Me.Label9.Text = "Label9"
         '
         'Panel6
         '
         Me.Panel6.Controls.Add(Me.RadioButton2)
         Me.Panel6.Controls.Add(Me.RadioButton5)
-        Me.Panel6.Location = New System.Drawing.Point(260, 2850)
+        Me.Panel6.Location = New System.Drawing.Point(260, 2855)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(298, 32)
-        Me.Panel6.TabIndex = 245
+        Me.Panel6.TabIndex = 246
         '
         'RadioButton2
         '
@@ -4070,6 +4069,7 @@ Partial Class Form103
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label74)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.ComboBox15)

@@ -109,7 +109,6 @@ Partial Class Form113
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.Label36 = New System.Windows.Forms.Label()
         Me.Button5 = New System.Windows.Forms.Button()
-        Me.TreeView1 = New System.Windows.Forms.TreeView()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
@@ -133,8 +132,12 @@ Partial Class Form113
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.TreeView1 = New System.Windows.Forms.TreeView()
         Me.TextBox19 = New System.Windows.Forms.TextBox()
         Me.TextBox22 = New System.Windows.Forms.TextBox()
+        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.Column19 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -198,9 +201,9 @@ Partial Class Form113
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton5 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.TextBox12 = New System.Windows.Forms.TextBox()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label12 = New System.Windows.Forms.Label()
@@ -210,9 +213,6 @@ Partial Class Form113
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.RadioButton5 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.Label18 = New System.Windows.Forms.Label()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.TextBox26 = New System.Windows.Forms.TextBox()
@@ -514,10 +514,9 @@ Partial Class Form113
         '
         Me.Panel4.Controls.Add(Me.Label36)
         Me.Panel4.Controls.Add(Me.Button5)
-        Me.Panel4.Controls.Add(Me.TreeView1)
         Me.Panel4.Location = New System.Drawing.Point(130, 33)
         Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(494, 262)
+        Me.Panel4.Size = New System.Drawing.Size(238, 38)
         Me.Panel4.TabIndex = 23
         Me.Panel4.Visible = False
         '
@@ -536,13 +535,6 @@ Partial Class Form113
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 1
         Me.Button5.Text = "Button5"
-        '
-        'TreeView1
-        '
-        Me.TreeView1.Location = New System.Drawing.Point(238, 6)
-        Me.TreeView1.Name = "TreeView1"
-        Me.TreeView1.Size = New System.Drawing.Size(250, 250)
-        Me.TreeView1.TabIndex = 2
         '
         'ListView1
         '
@@ -706,29 +698,60 @@ Partial Class Form113
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 41
         '
+        'TreeView1
+        '
+        Me.TreeView1.Location = New System.Drawing.Point(320, 327)
+        Me.TreeView1.Name = "TreeView1"
+        Me.TreeView1.Size = New System.Drawing.Size(250, 250)
+        Me.TreeView1.TabIndex = 42
+        '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(320, 327)
+        Me.TextBox19.Location = New System.Drawing.Point(576, 327)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox19.TabIndex = 42
+        Me.TextBox19.TabIndex = 43
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(476, 327)
+        Me.TextBox22.Location = New System.Drawing.Point(732, 327)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox22.TabIndex = 43
+        Me.TextBox22.TabIndex = 44
+        '
+        'RadioButton6
+        '
+        Me.RadioButton6.Location = New System.Drawing.Point(8, 583)
+        Me.RadioButton6.Name = "RadioButton6"
+        Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton6.TabIndex = 45
+        Me.RadioButton6.Text = "RadioButton6"
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.Location = New System.Drawing.Point(154, 583)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton8.TabIndex = 46
+        Me.RadioButton8.Text = "RadioButton8"
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.Location = New System.Drawing.Point(300, 583)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton7.TabIndex = 47
+        Me.RadioButton7.Text = "RadioButton7"
         '
         'DataGridView1
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column19, Me.Column12, Me.Column5, Me.Column6, Me.Column7, Me.Column1, Me.Column4, Me.Column11, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16, Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn18, Me.DataGridViewTextBoxColumn19})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 353)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 609)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 44
+        Me.DataGridView1.TabIndex = 48
         '
         'Column19
         '
@@ -907,10 +930,10 @@ Partial Class Form113
         Me.TabControl1.Controls.Add(Me.TabPage3)
         Me.TabControl1.Controls.Add(Me.TabPage6)
         Me.TabControl1.Controls.Add(Me.TabPage7)
-        Me.TabControl1.Location = New System.Drawing.Point(8, 559)
+        Me.TabControl1.Location = New System.Drawing.Point(8, 815)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.Size = New System.Drawing.Size(962, 70)
-        Me.TabControl1.TabIndex = 45
+        Me.TabControl1.TabIndex = 49
         '
         'TabPage2
         '
@@ -955,275 +978,180 @@ Partial Class Form113
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"ميزانية", "أرباح وخسائر", "متاجرة", "تصنيع"})
-        Me.ComboBox1.Location = New System.Drawing.Point(8, 635)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 891)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 46
+        Me.ComboBox1.TabIndex = 50
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(164, 635)
+        Me.Label44.Location = New System.Drawing.Point(164, 891)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 47
+        Me.Label44.TabIndex = 51
         Me.Label44.Text = "Label44"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 635)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 891)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 48
+        Me.DateTimePicker1.TabIndex = 52
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(446, 635)
+        Me.Label45.Location = New System.Drawing.Point(446, 891)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 49
+        Me.Label45.TabIndex = 53
         Me.Label45.Text = "Label45"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(572, 635)
+        Me.Label35.Location = New System.Drawing.Point(572, 891)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 50
+        Me.Label35.TabIndex = 54
         Me.Label35.Text = ""
         '
         'Label122
         '
-        Me.Label122.Location = New System.Drawing.Point(698, 635)
+        Me.Label122.Location = New System.Drawing.Point(698, 891)
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
-        Me.Label122.TabIndex = 51
+        Me.Label122.TabIndex = 55
         Me.Label122.Text = "Label122"
         '
         'TextBox27
         '
-        Me.TextBox27.Location = New System.Drawing.Point(824, 635)
+        Me.TextBox27.Location = New System.Drawing.Point(824, 891)
         Me.TextBox27.Name = "TextBox27"
         Me.TextBox27.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox27.TabIndex = 52
+        Me.TextBox27.TabIndex = 56
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(8, 662)
+        Me.Label20.Location = New System.Drawing.Point(8, 918)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 53
+        Me.Label20.TabIndex = 57
         Me.Label20.Text = "Label20"
         '
         'Label105
         '
-        Me.Label105.Location = New System.Drawing.Point(134, 662)
+        Me.Label105.Location = New System.Drawing.Point(134, 918)
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
-        Me.Label105.TabIndex = 54
+        Me.Label105.TabIndex = 58
         Me.Label105.Text = "Label105"
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(260, 662)
+        Me.Label104.Location = New System.Drawing.Point(260, 918)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
-        Me.Label104.TabIndex = 55
+        Me.Label104.TabIndex = 59
         Me.Label104.Text = "Label104"
         '
         'Label99
         '
-        Me.Label99.Location = New System.Drawing.Point(386, 662)
+        Me.Label99.Location = New System.Drawing.Point(386, 918)
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
-        Me.Label99.TabIndex = 56
+        Me.Label99.TabIndex = 60
         Me.Label99.Text = "Label99"
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(512, 662)
+        Me.TextBox15.Location = New System.Drawing.Point(512, 918)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox15.TabIndex = 57
+        Me.TextBox15.TabIndex = 61
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(668, 662)
+        Me.TextBox20.Location = New System.Drawing.Point(668, 918)
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox20.TabIndex = 58
+        Me.TextBox20.TabIndex = 62
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(824, 662)
+        Me.TextBox13.Location = New System.Drawing.Point(824, 918)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox13.TabIndex = 59
+        Me.TextBox13.TabIndex = 63
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(8, 688)
+        Me.TextBox14.Location = New System.Drawing.Point(8, 944)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox14.TabIndex = 60
+        Me.TextBox14.TabIndex = 64
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(164, 688)
+        Me.Label55.Location = New System.Drawing.Point(164, 944)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 61
+        Me.Label55.TabIndex = 65
         Me.Label55.Text = "Label55"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(290, 688)
+        Me.TextBox8.Location = New System.Drawing.Point(290, 944)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 62
+        Me.TextBox8.TabIndex = 66
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(446, 688)
+        Me.Label8.Location = New System.Drawing.Point(446, 944)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 63
+        Me.Label8.TabIndex = 67
         Me.Label8.Text = "Label8"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(572, 688)
+        Me.TextBox7.Location = New System.Drawing.Point(572, 944)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 64
+        Me.TextBox7.TabIndex = 68
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(728, 688)
+        Me.Label7.Location = New System.Drawing.Point(728, 944)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 65
+        Me.Label7.TabIndex = 69
         Me.Label7.Text = "Label7"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 714)
+        Me.TextBox6.Location = New System.Drawing.Point(8, 970)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 66
+        Me.TextBox6.TabIndex = 70
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(164, 714)
+        Me.Label10.Location = New System.Drawing.Point(164, 970)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 67
+        Me.Label10.TabIndex = 71
         Me.Label10.Text = "Label10"
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.RadioButton6)
-        Me.GroupBox1.Controls.Add(Me.RadioButton8)
-        Me.GroupBox1.Controls.Add(Me.RadioButton7)
-        Me.GroupBox1.Location = New System.Drawing.Point(290, 714)
+        Me.GroupBox1.Controls.Add(Me.RadioButton5)
+        Me.GroupBox1.Controls.Add(Me.RadioButton4)
+        Me.GroupBox1.Controls.Add(Me.RadioButton3)
+        Me.GroupBox1.Location = New System.Drawing.Point(290, 970)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(302, 74)
-        Me.GroupBox1.TabIndex = 68
+        Me.GroupBox1.TabIndex = 72
         Me.GroupBox1.Text = "GroupBox1"
-        '
-        'RadioButton6
-        '
-        Me.RadioButton6.Location = New System.Drawing.Point(8, 20)
-        Me.RadioButton6.Name = "RadioButton6"
-        Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton6.TabIndex = 0
-        Me.RadioButton6.Text = "RadioButton6"
-        '
-        'RadioButton8
-        '
-        Me.RadioButton8.Location = New System.Drawing.Point(154, 20)
-        Me.RadioButton8.Name = "RadioButton8"
-        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton8.TabIndex = 1
-        Me.RadioButton8.Text = "RadioButton8"
-        '
-        'RadioButton7
-        '
-        Me.RadioButton7.Location = New System.Drawing.Point(8, 46)
-        Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton7.TabIndex = 2
-        Me.RadioButton7.Text = "RadioButton7"
-        '
-        'TextBox12
-        '
-        Me.TextBox12.Location = New System.Drawing.Point(598, 714)
-        Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox12.TabIndex = 69
-        '
-        'TextBox10
-        '
-        Me.TextBox10.Location = New System.Drawing.Point(754, 714)
-        Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 70
-        '
-        'Label12
-        '
-        Me.Label12.Location = New System.Drawing.Point(8, 794)
-        Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 71
-        Me.Label12.Text = "Label12"
-        '
-        'TextBox11
-        '
-        Me.TextBox11.Location = New System.Drawing.Point(134, 794)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox11.TabIndex = 72
-        '
-        'Label13
-        '
-        Me.Label13.Location = New System.Drawing.Point(290, 794)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 73
-        Me.Label13.Text = "Label13"
-        '
-        'TextBox9
-        '
-        Me.TextBox9.Location = New System.Drawing.Point(416, 794)
-        Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 74
-        '
-        'Label11
-        '
-        Me.Label11.Location = New System.Drawing.Point(572, 794)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 75
-        Me.Label11.Text = "Label11"
-        '
-        'Label14
-        '
-        Me.Label14.Location = New System.Drawing.Point(698, 794)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 76
-        Me.Label14.Text = "Label14"
-        '
-        'GroupBox2
-        '
-        Me.GroupBox2.Controls.Add(Me.RadioButton5)
-        Me.GroupBox2.Controls.Add(Me.RadioButton4)
-        Me.GroupBox2.Controls.Add(Me.RadioButton3)
-        Me.GroupBox2.Location = New System.Drawing.Point(8, 820)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(302, 74)
-        Me.GroupBox2.TabIndex = 77
-        Me.GroupBox2.Text = "GroupBox2"
         '
         'RadioButton5
         '
@@ -1249,153 +1177,221 @@ Partial Class Form113
         Me.RadioButton3.TabIndex = 2
         Me.RadioButton3.Text = "RadioButton3"
         '
+        'TextBox12
+        '
+        Me.TextBox12.Location = New System.Drawing.Point(598, 970)
+        Me.TextBox12.Name = "TextBox12"
+        Me.TextBox12.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox12.TabIndex = 73
+        '
+        'TextBox10
+        '
+        Me.TextBox10.Location = New System.Drawing.Point(754, 970)
+        Me.TextBox10.Name = "TextBox10"
+        Me.TextBox10.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox10.TabIndex = 74
+        '
+        'Label12
+        '
+        Me.Label12.Location = New System.Drawing.Point(8, 1050)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(120, 20)
+        Me.Label12.TabIndex = 75
+        Me.Label12.Text = "Label12"
+        '
+        'TextBox11
+        '
+        Me.TextBox11.Location = New System.Drawing.Point(134, 1050)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox11.TabIndex = 76
+        '
+        'Label13
+        '
+        Me.Label13.Location = New System.Drawing.Point(290, 1050)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(120, 20)
+        Me.Label13.TabIndex = 77
+        Me.Label13.Text = "Label13"
+        '
+        'TextBox9
+        '
+        Me.TextBox9.Location = New System.Drawing.Point(416, 1050)
+        Me.TextBox9.Name = "TextBox9"
+        Me.TextBox9.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox9.TabIndex = 78
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(572, 1050)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(120, 20)
+        Me.Label11.TabIndex = 79
+        Me.Label11.Text = "Label11"
+        '
+        'Label14
+        '
+        Me.Label14.Location = New System.Drawing.Point(698, 1050)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(120, 20)
+        Me.Label14.TabIndex = 80
+        Me.Label14.Text = "Label14"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 1076)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox2.TabIndex = 81
+        Me.GroupBox2.Text = "GroupBox2"
+        '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(316, 820)
+        Me.Label18.Location = New System.Drawing.Point(214, 1076)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 78
+        Me.Label18.TabIndex = 82
         Me.Label18.Text = "Label18"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(442, 820)
+        Me.Label17.Location = New System.Drawing.Point(340, 1076)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 79
+        Me.Label17.TabIndex = 83
         Me.Label17.Text = "Label17"
         '
         'TextBox26
         '
-        Me.TextBox26.Location = New System.Drawing.Point(568, 820)
+        Me.TextBox26.Location = New System.Drawing.Point(466, 1076)
         Me.TextBox26.Name = "TextBox26"
         Me.TextBox26.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox26.TabIndex = 80
+        Me.TextBox26.TabIndex = 84
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(724, 820)
+        Me.Label27.Location = New System.Drawing.Point(622, 1076)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 81
+        Me.Label27.TabIndex = 85
         Me.Label27.Text = ""
         '
         'ComboBox4
         '
         Me.ComboBox4.Items.AddRange(New Object() {"افتراضي الفاتورة", "مستهلك", "مفرق", "تصدير", "موزع", "1/2جملة", "جملة", "آخر بيع", "سعرآخر بيع للزبون", "السعر الوسطي", "آخر شراء"})
-        Me.ComboBox4.Location = New System.Drawing.Point(8, 900)
+        Me.ComboBox4.Location = New System.Drawing.Point(748, 1076)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 82
+        Me.ComboBox4.TabIndex = 86
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(164, 900)
+        Me.TextBox16.Location = New System.Drawing.Point(8, 1142)
         Me.TextBox16.Name = "TextBox16"
         Me.TextBox16.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox16.TabIndex = 83
+        Me.TextBox16.TabIndex = 87
         '
         'ListBox2
         '
         Me.ListBox2.Location = New System.Drawing.Point(446, 320)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 84
+        Me.ListBox2.TabIndex = 88
         Me.ListBox2.Visible = False
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(320, 900)
+        Me.CheckBox2.Location = New System.Drawing.Point(164, 1142)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 85
+        Me.CheckBox2.TabIndex = 89
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Panel3
         '
-        Me.Panel3.Location = New System.Drawing.Point(466, 900)
+        Me.Panel3.Location = New System.Drawing.Point(310, 1142)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(200, 40)
-        Me.Panel3.TabIndex = 86
+        Me.Panel3.TabIndex = 90
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(672, 900)
+        Me.Label15.Location = New System.Drawing.Point(516, 1142)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 87
+        Me.Label15.TabIndex = 91
         Me.Label15.Text = "Label15"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(798, 900)
+        Me.Label61.Location = New System.Drawing.Point(642, 1142)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 88
+        Me.Label61.TabIndex = 92
         Me.Label61.Text = "Label61"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(8, 946)
+        Me.Label24.Location = New System.Drawing.Point(768, 1142)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 89
+        Me.Label24.TabIndex = 93
         Me.Label24.Text = "Label24"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(134, 946)
+        Me.Label25.Location = New System.Drawing.Point(8, 1188)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 90
+        Me.Label25.TabIndex = 94
         Me.Label25.Text = "Label25"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(260, 946)
+        Me.Label26.Location = New System.Drawing.Point(134, 1188)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 91
+        Me.Label26.TabIndex = 95
         Me.Label26.Text = "Label26"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(386, 946)
+        Me.Label5.Location = New System.Drawing.Point(260, 1188)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 92
+        Me.Label5.TabIndex = 96
         Me.Label5.Text = "Label5"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(512, 946)
+        Me.Label4.Location = New System.Drawing.Point(386, 1188)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 93
+        Me.Label4.TabIndex = 97
         Me.Label4.Text = "Label4"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(638, 946)
+        Me.Label3.Location = New System.Drawing.Point(512, 1188)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 94
+        Me.Label3.TabIndex = 98
         Me.Label3.Text = "Label3"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(764, 946)
+        Me.Label1.Location = New System.Drawing.Point(638, 1188)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 95
+        Me.Label1.TabIndex = 99
         Me.Label1.Text = "Label1"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 972)
+        Me.Label28.Location = New System.Drawing.Point(764, 1188)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 96
+        Me.Label28.TabIndex = 100
         Me.Label28.Text = "Label28"
         '
         'ListBox12
@@ -1403,7 +1399,7 @@ Partial Class Form113
         Me.ListBox12.Location = New System.Drawing.Point(446, 106)
         Me.ListBox12.Name = "ListBox12"
         Me.ListBox12.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox12.TabIndex = 97
+        Me.ListBox12.TabIndex = 101
         Me.ListBox12.Visible = False
         '
         'ContextMenuStrip1
@@ -1416,10 +1412,10 @@ Partial Class Form113
         Me.Panel2.Controls.Add(Me.CheckBox3)
         Me.Panel2.Controls.Add(Me.CheckBox4)
         Me.Panel2.Controls.Add(Me.CheckBox5)
-        Me.Panel2.Location = New System.Drawing.Point(134, 972)
+        Me.Panel2.Location = New System.Drawing.Point(8, 1214)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(298, 58)
-        Me.Panel2.TabIndex = 98
+        Me.Panel2.TabIndex = 102
         '
         'CheckBox3
         '
@@ -1447,60 +1443,60 @@ Partial Class Form113
         '
         'Panel5
         '
-        Me.Panel5.Location = New System.Drawing.Point(438, 972)
+        Me.Panel5.Location = New System.Drawing.Point(312, 1214)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(200, 40)
-        Me.Panel5.TabIndex = 99
+        Me.Panel5.TabIndex = 103
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(644, 972)
+        Me.RadioButton2.Location = New System.Drawing.Point(518, 1214)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton2.TabIndex = 100
+        Me.RadioButton2.TabIndex = 104
         Me.RadioButton2.Text = "RadioButton2"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(8, 1036)
+        Me.ListBox3.Location = New System.Drawing.Point(664, 1214)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 101
+        Me.ListBox3.TabIndex = 105
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(214, 1036)
+        Me.ListBox4.Location = New System.Drawing.Point(8, 1315)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 102
+        Me.ListBox4.TabIndex = 106
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(420, 1036)
+        Me.ListBox5.Location = New System.Drawing.Point(214, 1315)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 103
+        Me.ListBox5.TabIndex = 107
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(626, 1036)
+        Me.ListBox6.Location = New System.Drawing.Point(420, 1315)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 104
+        Me.ListBox6.TabIndex = 108
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(8, 1137)
+        Me.ListBox7.Location = New System.Drawing.Point(626, 1315)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 105
+        Me.ListBox7.TabIndex = 109
         '
         'ListBox8
         '
-        Me.ListBox8.Location = New System.Drawing.Point(214, 1137)
+        Me.ListBox8.Location = New System.Drawing.Point(8, 1416)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 106
+        Me.ListBox8.TabIndex = 110
         '
         'ImageList1
         '
@@ -1571,8 +1567,12 @@ Partial Class Form113
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.TextBox4)
+        Me.Controls.Add(Me.TreeView1)
         Me.Controls.Add(Me.TextBox19)
         Me.Controls.Add(Me.TextBox22)
+        Me.Controls.Add(Me.RadioButton6)
+        Me.Controls.Add(Me.RadioButton8)
+        Me.Controls.Add(Me.RadioButton7)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.ComboBox1)

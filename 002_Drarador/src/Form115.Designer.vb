@@ -150,6 +150,7 @@ Partial Class Form115
         Me.Label31 = New System.Windows.Forms.Label()
         Me.Label175 = New System.Windows.Forms.Label()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
         Me.Label24 = New System.Windows.Forms.Label()
@@ -302,7 +303,6 @@ Partial Class Form115
         Me.ToolStripLabel9 = New System.Windows.Forms.ToolStripLabel()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.GroupBox23 = New System.Windows.Forms.GroupBox()
@@ -1074,74 +1074,82 @@ Partial Class Form115
         Me.CheckBox1.TabIndex = 48
         Me.CheckBox1.Text = "CheckBox1"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(280, 881)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 49
+        Me.Button1.Text = "Button1"
+        '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(280, 881)
+        Me.Label10.Location = New System.Drawing.Point(386, 881)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 49
+        Me.Label10.TabIndex = 50
         Me.Label10.Text = "Label10"
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(406, 881)
+        Me.Label74.Location = New System.Drawing.Point(512, 881)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 50
+        Me.Label74.TabIndex = 51
         Me.Label74.Text = "Label74"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(532, 881)
+        Me.Label24.Location = New System.Drawing.Point(638, 881)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 51
+        Me.Label24.TabIndex = 52
         Me.Label24.Text = "Label24"
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(658, 881)
+        Me.ComboBox5.Location = New System.Drawing.Point(764, 881)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 52
+        Me.ComboBox5.TabIndex = 53
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(814, 881)
+        Me.CheckBox2.Location = New System.Drawing.Point(8, 913)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 53
+        Me.CheckBox2.TabIndex = 54
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(8, 908)
+        Me.Button3.Location = New System.Drawing.Point(154, 913)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 54
+        Me.Button3.TabIndex = 55
         Me.Button3.Text = "Button3"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(114, 908)
+        Me.ListBox3.Location = New System.Drawing.Point(260, 913)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 55
+        Me.ListBox3.TabIndex = 56
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(320, 908)
+        Me.Label11.Location = New System.Drawing.Point(466, 913)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 56
+        Me.Label11.TabIndex = 57
         Me.Label11.Text = "Label11"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(446, 908)
+        Me.ProgressBar1.Location = New System.Drawing.Point(592, 913)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 57
+        Me.ProgressBar1.TabIndex = 58
         '
         'ContextMenuStrip1
         '
@@ -1257,357 +1265,357 @@ Partial Class Form115
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"آجل", "نقدي"})
-        Me.ComboBox1.Location = New System.Drawing.Point(602, 908)
+        Me.ComboBox1.Location = New System.Drawing.Point(748, 913)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 58
+        Me.ComboBox1.TabIndex = 59
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(764, 1055)
+        Me.ListBox2.Location = New System.Drawing.Point(8, 1086)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 59
+        Me.ListBox2.TabIndex = 60
         Me.ListBox2.Visible = False
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(758, 908)
+        Me.Label29.Location = New System.Drawing.Point(8, 1014)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 60
+        Me.Label29.TabIndex = 61
         Me.Label29.Text = ""
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 1009)
+        Me.Label28.Location = New System.Drawing.Point(134, 1014)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 61
+        Me.Label28.TabIndex = 62
         Me.Label28.Text = "Label28"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(134, 1009)
+        Me.TextBox7.Location = New System.Drawing.Point(260, 1014)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 62
+        Me.TextBox7.TabIndex = 63
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(290, 1009)
+        Me.Label27.Location = New System.Drawing.Point(416, 1014)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 63
+        Me.Label27.TabIndex = 64
         Me.Label27.Text = "Label27"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(416, 1009)
+        Me.TextBox6.Location = New System.Drawing.Point(542, 1014)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 64
+        Me.TextBox6.TabIndex = 65
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(572, 1009)
+        Me.Label26.Location = New System.Drawing.Point(698, 1014)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 65
+        Me.Label26.TabIndex = 66
         Me.Label26.Text = "Label26"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(698, 1009)
+        Me.Label23.Location = New System.Drawing.Point(824, 1014)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 66
+        Me.Label23.TabIndex = 67
         Me.Label23.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(824, 1009)
+        Me.Label22.Location = New System.Drawing.Point(8, 1040)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 67
+        Me.Label22.TabIndex = 68
         Me.Label22.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(8, 1035)
+        Me.Label20.Location = New System.Drawing.Point(134, 1040)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 68
+        Me.Label20.TabIndex = 69
         Me.Label20.Text = "Label20"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(134, 1035)
+        Me.Label19.Location = New System.Drawing.Point(260, 1040)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 69
+        Me.Label19.TabIndex = 70
         Me.Label19.Text = "Label19"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(260, 1035)
+        Me.Label8.Location = New System.Drawing.Point(386, 1040)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 70
+        Me.Label8.TabIndex = 71
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(386, 1035)
+        Me.Label7.Location = New System.Drawing.Point(512, 1040)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 71
+        Me.Label7.TabIndex = 72
         Me.Label7.Text = "Label7"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(512, 1035)
+        Me.Label6.Location = New System.Drawing.Point(638, 1040)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 72
+        Me.Label6.TabIndex = 73
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(638, 1035)
+        Me.Label5.Location = New System.Drawing.Point(764, 1040)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 73
+        Me.Label5.TabIndex = 74
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(764, 1035)
+        Me.TextBox2.Location = New System.Drawing.Point(8, 1066)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 74
+        Me.TextBox2.TabIndex = 75
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(8, 1061)
+        Me.Label4.Location = New System.Drawing.Point(164, 1066)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 75
+        Me.Label4.TabIndex = 76
         Me.Label4.Text = "Label4"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(134, 1061)
+        Me.TextBox8.Location = New System.Drawing.Point(290, 1066)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 76
+        Me.TextBox8.TabIndex = 77
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(290, 1061)
+        Me.Label30.Location = New System.Drawing.Point(446, 1066)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 77
+        Me.Label30.TabIndex = 78
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(416, 1061)
+        Me.ComboBox2.Location = New System.Drawing.Point(572, 1066)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 78
+        Me.ComboBox2.TabIndex = 79
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(572, 1061)
+        Me.ListBox4.Location = New System.Drawing.Point(728, 1066)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 79
+        Me.ListBox4.TabIndex = 80
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(778, 1061)
+        Me.Label2.Location = New System.Drawing.Point(8, 1167)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 80
+        Me.Label2.TabIndex = 81
         Me.Label2.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(8, 1162)
+        Me.Label45.Location = New System.Drawing.Point(134, 1167)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 81
+        Me.Label45.TabIndex = 82
         Me.Label45.Text = "Label45"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(134, 1162)
+        Me.Label1.Location = New System.Drawing.Point(260, 1167)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 82
+        Me.Label1.TabIndex = 83
         Me.Label1.Text = "Label1"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(260, 1162)
+        Me.Label48.Location = New System.Drawing.Point(386, 1167)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 83
+        Me.Label48.TabIndex = 84
         Me.Label48.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(386, 1162)
+        Me.Label49.Location = New System.Drawing.Point(512, 1167)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 84
+        Me.Label49.TabIndex = 85
         Me.Label49.Text = "Label49"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(512, 1162)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(638, 1167)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 85
+        Me.DomainUpDown1.TabIndex = 86
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(638, 1162)
+        Me.Label207.Location = New System.Drawing.Point(764, 1167)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 86
+        Me.Label207.TabIndex = 87
         Me.Label207.Text = "Label207"
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(764, 1162)
+        Me.ComboBox4.Location = New System.Drawing.Point(8, 1193)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 87
+        Me.ComboBox4.TabIndex = 88
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(8, 1189)
+        Me.Label80.Location = New System.Drawing.Point(164, 1193)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 88
+        Me.Label80.TabIndex = 89
         Me.Label80.Text = "Label80"
         '
         'ListBox13
         '
-        Me.ListBox13.Location = New System.Drawing.Point(134, 1189)
+        Me.ListBox13.Location = New System.Drawing.Point(290, 1193)
         Me.ListBox13.Name = "ListBox13"
         Me.ListBox13.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox13.TabIndex = 89
+        Me.ListBox13.TabIndex = 90
         '
         'ComboBox9
         '
-        Me.ComboBox9.Location = New System.Drawing.Point(340, 1189)
+        Me.ComboBox9.Location = New System.Drawing.Point(496, 1193)
         Me.ComboBox9.Name = "ComboBox9"
         Me.ComboBox9.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox9.TabIndex = 90
+        Me.ComboBox9.TabIndex = 91
         '
         'ComboBox8
         '
-        Me.ComboBox8.Location = New System.Drawing.Point(496, 1189)
+        Me.ComboBox8.Location = New System.Drawing.Point(652, 1193)
         Me.ComboBox8.Name = "ComboBox8"
         Me.ComboBox8.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox8.TabIndex = 91
+        Me.ComboBox8.TabIndex = 92
         '
         'Label125
         '
-        Me.Label125.Location = New System.Drawing.Point(652, 1189)
+        Me.Label125.Location = New System.Drawing.Point(808, 1193)
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
-        Me.Label125.TabIndex = 92
+        Me.Label125.TabIndex = 93
         Me.Label125.Text = "Label125"
         '
         'Label126
         '
-        Me.Label126.Location = New System.Drawing.Point(778, 1189)
+        Me.Label126.Location = New System.Drawing.Point(8, 1294)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
-        Me.Label126.TabIndex = 93
+        Me.Label126.TabIndex = 94
         Me.Label126.Text = "Label126"
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(8, 1290)
+        Me.ComboBox7.Location = New System.Drawing.Point(134, 1294)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox7.TabIndex = 94
+        Me.ComboBox7.TabIndex = 95
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(164, 1290)
+        Me.RadioButton3.Location = New System.Drawing.Point(290, 1294)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 95
+        Me.RadioButton3.TabIndex = 96
         Me.RadioButton3.Text = "RadioButton3"
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(310, 1290)
+        Me.RadioButton4.Location = New System.Drawing.Point(436, 1294)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 96
+        Me.RadioButton4.TabIndex = 97
         Me.RadioButton4.Text = "RadioButton4"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(456, 1290)
+        Me.TextBox18.Location = New System.Drawing.Point(582, 1294)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 97
+        Me.TextBox18.TabIndex = 98
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(612, 1290)
+        Me.Label120.Location = New System.Drawing.Point(738, 1294)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
-        Me.Label120.TabIndex = 98
+        Me.Label120.TabIndex = 99
         Me.Label120.Text = "Label120"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(738, 1290)
+        Me.Label12.Location = New System.Drawing.Point(8, 1321)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 99
+        Me.Label12.TabIndex = 100
         Me.Label12.Text = ""
         '
         'ComboBox6
         '
         Me.ComboBox6.Items.AddRange(New Object() {"مستهلك", "مفرق", "تصدير", "موزع", "1/2جملة", "جملة", "آخر بيع", "السعر الوسطي", "آخر شراء", "سعرآخر بيع للزبون"})
-        Me.ComboBox6.Location = New System.Drawing.Point(8, 1317)
+        Me.ComboBox6.Location = New System.Drawing.Point(134, 1321)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 100
+        Me.ComboBox6.TabIndex = 101
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(164, 1317)
+        Me.Label13.Location = New System.Drawing.Point(290, 1321)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 101
+        Me.Label13.TabIndex = 102
         Me.Label13.Text = "Label13"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 1317)
+        Me.Label14.Location = New System.Drawing.Point(416, 1321)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 102
+        Me.Label14.TabIndex = 103
         Me.Label14.Text = "Label14"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(416, 1317)
+        Me.Label17.Location = New System.Drawing.Point(542, 1321)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 103
+        Me.Label17.TabIndex = 104
         Me.Label17.Text = ""
         '
         'Panel1
@@ -1615,7 +1623,7 @@ Partial Class Form115
         Me.Panel1.Location = New System.Drawing.Point(8, 83)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 104
+        Me.Panel1.TabIndex = 105
         Me.Panel1.Visible = False
         '
         'DataGridView1
@@ -1623,10 +1631,10 @@ Partial Class Form115
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column4, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column21, Me.Column20, Me.Column10, Me.Column22, Me.Column23, Me.Column24, Me.Column11, Me.Column28, Me.Column25, Me.Column1, Me.Column2, Me.Column15, Me.Column18, Me.Column12, Me.Column13, Me.Column26, Me.Column27, Me.Column3, Me.Column14, Me.Column125, Me.DataGridViewTextBoxColumn43, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.CalendarColumn1, Me.Column16, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn48})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 1344)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 1348)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 105
+        Me.DataGridView1.TabIndex = 106
         '
         'Column4
         '
@@ -1845,86 +1853,86 @@ Partial Class Form115
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 1344)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 1348)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 106
+        Me.TextBox3.TabIndex = 107
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(8, 1550)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 1554)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 107
+        Me.TextBox5.TabIndex = 108
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(164, 1550)
+        Me.Label21.Location = New System.Drawing.Point(164, 1554)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 108
+        Me.Label21.TabIndex = 109
         Me.Label21.Text = "Label21"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 1550)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 1554)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 109
+        Me.DateTimePicker2.TabIndex = 110
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(446, 1550)
+        Me.Button4.Location = New System.Drawing.Point(446, 1554)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 110
+        Me.Button4.TabIndex = 111
         Me.Button4.Text = "Button4"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(552, 1550)
+        Me.Label33.Location = New System.Drawing.Point(552, 1554)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 111
+        Me.Label33.TabIndex = 112
         Me.Label33.Text = ""
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(678, 1550)
+        Me.Label34.Location = New System.Drawing.Point(678, 1554)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 112
+        Me.Label34.TabIndex = 113
         Me.Label34.Text = ""
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(804, 1550)
+        Me.Button5.Location = New System.Drawing.Point(804, 1554)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 113
+        Me.Button5.TabIndex = 114
         Me.Button5.Text = "Button5"
         '
         'ComboBox10
         '
-        Me.ComboBox10.Location = New System.Drawing.Point(8, 1582)
+        Me.ComboBox10.Location = New System.Drawing.Point(8, 1586)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox10.TabIndex = 114
+        Me.ComboBox10.TabIndex = 115
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(164, 1582)
+        Me.Label37.Location = New System.Drawing.Point(164, 1586)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 115
+        Me.Label37.TabIndex = 116
         Me.Label37.Text = "Label37"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(290, 1582)
+        Me.Label36.Location = New System.Drawing.Point(290, 1586)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 116
+        Me.Label36.TabIndex = 117
         Me.Label36.Text = "Label36"
         '
         'MenuStrip1
@@ -1933,7 +1941,7 @@ Partial Class Form115
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 117
+        Me.MenuStrip1.TabIndex = 118
         '
         'ToolStripMenuItem14
         '
@@ -2018,12 +2026,11 @@ Partial Class Form115
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Location = New System.Drawing.Point(214, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(218, 64)
-        Me.Panel3.TabIndex = 118
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
+        Me.Panel3.TabIndex = 119
         Me.Panel3.Visible = False
         '
         'Button2
@@ -2034,36 +2041,28 @@ Partial Class Form115
         Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(112, 6)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(6, 38)
+        Me.TextBox10.Location = New System.Drawing.Point(112, 6)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 2
+        Me.TextBox10.TabIndex = 1
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(416, 1582)
+        Me.Label40.Location = New System.Drawing.Point(416, 1586)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 119
+        Me.Label40.TabIndex = 120
         Me.Label40.Text = "Label40"
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(438, 83)
+        Me.GroupBox23.Location = New System.Drawing.Point(488, 83)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 120
+        Me.GroupBox23.TabIndex = 121
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -2077,67 +2076,67 @@ Partial Class Form115
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(542, 1582)
+        Me.Button51.Location = New System.Drawing.Point(542, 1586)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 121
+        Me.Button51.TabIndex = 122
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(648, 1582)
+        Me.Label218.Location = New System.Drawing.Point(648, 1586)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 122
+        Me.Label218.TabIndex = 123
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(774, 1582)
+        Me.Label186.Location = New System.Drawing.Point(774, 1586)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 123
+        Me.Label186.TabIndex = 124
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(8, 1614)
+        Me.Label185.Location = New System.Drawing.Point(8, 1618)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 124
+        Me.Label185.TabIndex = 125
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(134, 1614)
+        Me.Label191.Location = New System.Drawing.Point(134, 1618)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 125
+        Me.Label191.TabIndex = 126
         Me.Label191.Text = "Label191"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(260, 1614)
+        Me.Label44.Location = New System.Drawing.Point(260, 1618)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 126
+        Me.Label44.TabIndex = 127
         Me.Label44.Text = "Label44"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(386, 1614)
+        Me.PictureBox1.Location = New System.Drawing.Point(386, 1618)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 127
+        Me.PictureBox1.TabIndex = 128
         '
         'GroupBox22
         '
         Me.GroupBox22.Controls.Add(Me.Button9)
         Me.GroupBox22.Controls.Add(Me.Button8)
-        Me.GroupBox22.Location = New System.Drawing.Point(560, 83)
+        Me.GroupBox22.Location = New System.Drawing.Point(610, 83)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(222, 54)
-        Me.GroupBox22.TabIndex = 128
+        Me.GroupBox22.TabIndex = 129
         Me.GroupBox22.Text = "GroupBox22"
         Me.GroupBox22.Visible = False
         '
@@ -2165,7 +2164,7 @@ Partial Class Form115
         Me.ListView3.Location = New System.Drawing.Point(8, 83)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
-        Me.ListView3.TabIndex = 129
+        Me.ListView3.TabIndex = 130
         Me.ListView3.Visible = False
         '
         'ColumnHeader22
@@ -2218,10 +2217,10 @@ Partial Class Form115
         Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader20, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader21})
         Me.ListView2.FullRowSelect = True
         Me.ListView2.HideSelection = False
-        Me.ListView2.Location = New System.Drawing.Point(492, 1614)
+        Me.ListView2.Location = New System.Drawing.Point(492, 1618)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 130
+        Me.ListView2.TabIndex = 131
         '
         'ColumnHeader20
         '
@@ -2258,10 +2257,10 @@ Partial Class Form115
         Me.DataGridView2.AllowUserToAddRows = False
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CalendarColumn2, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16, Me.DataGridViewTextBoxColumn18, Me.DataGridViewTextBoxColumn19, Me.DataGridViewTextBoxColumn20, Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22, Me.DataGridViewTextBoxColumn23, Me.DataGridViewTextBoxColumn24, Me.DataGridViewTextBoxColumn25, Me.DataGridViewTextBoxColumn26, Me.DataGridViewTextBoxColumn27, Me.DataGridViewTextBoxColumn28, Me.DataGridViewTextBoxColumn29, Me.DataGridViewTextBoxColumn30, Me.DataGridViewTextBoxColumn31, Me.DataGridViewTextBoxColumn32, Me.DataGridViewTextBoxColumn33, Me.Column19, Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn34, Me.Column53, Me.Column44, Me.Column54, Me.Column30, Me.Column50, Me.Column51, Me.Column52, Me.Column31, Me.Column33, Me.Column34, Me.Column35, Me.Column36, Me.Column37, Me.Column38, Me.Column39, Me.Column40, Me.Column41, Me.Column42, Me.Column45, Me.Column46, Me.Column47, Me.Column48, Me.Column17, Me.DataGridViewTextBoxColumn35, Me.DataGridViewTextBoxColumn36, Me.DataGridViewTextBoxColumn37, Me.DataGridViewTextBoxColumn38, Me.DataGridViewTextBoxColumn39, Me.DataGridViewTextBoxColumn40, Me.DataGridViewTextBoxColumn41, Me.DataGridViewTextBoxColumn42})
-        Me.DataGridView2.Location = New System.Drawing.Point(8, 1770)
+        Me.DataGridView2.Location = New System.Drawing.Point(8, 1774)
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView2.TabIndex = 131
+        Me.DataGridView2.TabIndex = 132
         '
         'CalendarColumn2
         '
@@ -2535,212 +2534,212 @@ Partial Class Form115
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(774, 1770)
+        Me.TextBox4.Location = New System.Drawing.Point(774, 1774)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 132
+        Me.TextBox4.TabIndex = 133
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(8, 1976)
+        Me.Label15.Location = New System.Drawing.Point(8, 1980)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 133
+        Me.Label15.TabIndex = 134
         Me.Label15.Text = "Label15"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(134, 1976)
+        Me.Label16.Location = New System.Drawing.Point(134, 1980)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 134
+        Me.Label16.TabIndex = 135
         Me.Label16.Text = ""
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(260, 1976)
+        Me.Label25.Location = New System.Drawing.Point(260, 1980)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 135
+        Me.Label25.TabIndex = 136
         Me.Label25.Text = "Label25"
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(386, 1976)
+        Me.ComboBox11.Location = New System.Drawing.Point(386, 1980)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox11.TabIndex = 136
+        Me.ComboBox11.TabIndex = 137
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(542, 1976)
+        Me.Label32.Location = New System.Drawing.Point(542, 1980)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 137
+        Me.Label32.TabIndex = 138
         Me.Label32.Text = "Label32"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(668, 1976)
+        Me.Label39.Location = New System.Drawing.Point(668, 1980)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 138
+        Me.Label39.TabIndex = 139
         Me.Label39.Text = "Label39"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(794, 1976)
+        Me.Label35.Location = New System.Drawing.Point(794, 1980)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 139
+        Me.Label35.TabIndex = 140
         Me.Label35.Text = "Label35"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(8, 2003)
+        Me.Label18.Location = New System.Drawing.Point(8, 2007)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 140
+        Me.Label18.TabIndex = 141
         Me.Label18.Text = "Label18"
         '
         'PanelEx1
         '
-        Me.PanelEx1.Location = New System.Drawing.Point(134, 2003)
+        Me.PanelEx1.Location = New System.Drawing.Point(134, 2007)
         Me.PanelEx1.Name = "PanelEx1"
         Me.PanelEx1.Size = New System.Drawing.Size(200, 40)
-        Me.PanelEx1.TabIndex = 141
+        Me.PanelEx1.TabIndex = 142
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(340, 2003)
+        Me.Label43.Location = New System.Drawing.Point(340, 2007)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 142
+        Me.Label43.TabIndex = 143
         Me.Label43.Text = ""
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(466, 2003)
+        Me.Label42.Location = New System.Drawing.Point(466, 2007)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 143
+        Me.Label42.TabIndex = 144
         Me.Label42.Text = ""
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(592, 2003)
+        Me.Label41.Location = New System.Drawing.Point(592, 2007)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 144
+        Me.Label41.TabIndex = 145
         Me.Label41.Text = ""
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(718, 2003)
+        Me.Label38.Location = New System.Drawing.Point(718, 2007)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 145
+        Me.Label38.TabIndex = 146
         Me.Label38.Text = ""
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(844, 2003)
+        Me.Label46.Location = New System.Drawing.Point(844, 2007)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 146
+        Me.Label46.TabIndex = 147
         Me.Label46.Text = "Label46"
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(8, 2049)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 2053)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 147
+        Me.ListBox7.TabIndex = 148
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(214, 2049)
+        Me.ListBox6.Location = New System.Drawing.Point(214, 2053)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 148
+        Me.ListBox6.TabIndex = 149
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(420, 2049)
+        Me.ListBox5.Location = New System.Drawing.Point(420, 2053)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 149
+        Me.ListBox5.TabIndex = 150
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(626, 2049)
+        Me.Label50.Location = New System.Drawing.Point(626, 2053)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 150
+        Me.Label50.TabIndex = 151
         Me.Label50.Text = ""
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(752, 2049)
+        Me.Label51.Location = New System.Drawing.Point(752, 2053)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 151
+        Me.Label51.TabIndex = 152
         Me.Label51.Text = "Label51"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(8, 2150)
+        Me.Label52.Location = New System.Drawing.Point(8, 2154)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 152
+        Me.Label52.TabIndex = 153
         Me.Label52.Text = ""
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(134, 2150)
+        Me.Label53.Location = New System.Drawing.Point(134, 2154)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 153
+        Me.Label53.TabIndex = 154
         Me.Label53.Text = "Label53"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(260, 2150)
+        Me.Label62.Location = New System.Drawing.Point(260, 2154)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 154
+        Me.Label62.TabIndex = 155
         Me.Label62.Text = ""
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(386, 2150)
+        Me.Label68.Location = New System.Drawing.Point(386, 2154)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 155
+        Me.Label68.TabIndex = 156
         Me.Label68.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(512, 2150)
+        Me.Label69.Location = New System.Drawing.Point(512, 2154)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 156
+        Me.Label69.TabIndex = 157
         Me.Label69.Text = "Label69"
         '
         'Label1056
         '
-        Me.Label1056.Location = New System.Drawing.Point(638, 2150)
+        Me.Label1056.Location = New System.Drawing.Point(638, 2154)
         Me.Label1056.Name = "Label1056"
         Me.Label1056.Size = New System.Drawing.Size(120, 20)
-        Me.Label1056.TabIndex = 157
+        Me.Label1056.TabIndex = 158
         Me.Label1056.Text = "السعر الوسطي"
         '
         'Label1070
         '
-        Me.Label1070.Location = New System.Drawing.Point(764, 2150)
+        Me.Label1070.Location = New System.Drawing.Point(764, 2154)
         Me.Label1070.Name = "Label1070"
         Me.Label1070.Size = New System.Drawing.Size(120, 20)
-        Me.Label1070.TabIndex = 158
+        Me.Label1070.TabIndex = 159
         Me.Label1070.Text = "موزع"
         '
         'OpenFileDialog1
@@ -2886,6 +2885,7 @@ Partial Class Form115
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.Label175)
         Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.Label24)

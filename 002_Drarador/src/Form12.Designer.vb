@@ -133,8 +133,8 @@ Partial Class Form12
         Me.ComboBox4 = New System.Windows.Forms.ComboBox()
         Me.Label74 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
@@ -145,11 +145,11 @@ Partial Class Form12
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Button21 = New System.Windows.Forms.Button()
         Me.GroupBox13 = New System.Windows.Forms.GroupBox()
-        Me.Label88 = New System.Windows.Forms.Label()
         Me.TextBox14 = New System.Windows.Forms.TextBox()
         Me.ListBox11 = New System.Windows.Forms.ListBox()
         Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
         Me.Label87 = New System.Windows.Forms.Label()
+        Me.Label88 = New System.Windows.Forms.Label()
         Me.Label89 = New System.Windows.Forms.Label()
         Me.Label90 = New System.Windows.Forms.Label()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
@@ -278,20 +278,20 @@ Partial Class Form12
         Me.Label54 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label55 = New System.Windows.Forms.Label()
+        Me.Button8 = New System.Windows.Forms.Button()
         Me.Label60 = New System.Windows.Forms.Label()
         Me.Label61 = New System.Windows.Forms.Label()
         Me.Label62 = New System.Windows.Forms.Label()
         Me.Button9 = New System.Windows.Forms.Button()
-        Me.Button8 = New System.Windows.Forms.Button()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.Label64 = New System.Windows.Forms.Label()
         Me.Label65 = New System.Windows.Forms.Label()
+        Me.Button5 = New System.Windows.Forms.Button()
         Me.Label63 = New System.Windows.Forms.Label()
         Me.Label66 = New System.Windows.Forms.Label()
         Me.Label67 = New System.Windows.Forms.Label()
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
-        Me.Button5 = New System.Windows.Forms.Button()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
         Me.Label68 = New System.Windows.Forms.Label()
         Me.Label69 = New System.Windows.Forms.Label()
@@ -817,220 +817,216 @@ Partial Class Form12
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 397)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 42
         Me.GroupBox11.Text = "GroupBox11"
         '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
-        '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(150, 397)
+        Me.Label80.Location = New System.Drawing.Point(214, 397)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 43
         Me.Label80.Text = "Label80"
         '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(340, 397)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 44
+        Me.Label81.Text = "Label81"
+        '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(276, 397)
+        Me.Button2.Location = New System.Drawing.Point(466, 397)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 44
+        Me.Button2.TabIndex = 45
         Me.Button2.Text = "Button2"
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(382, 397)
+        Me.Label82.Location = New System.Drawing.Point(572, 397)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
-        Me.Label82.TabIndex = 45
+        Me.Label82.TabIndex = 46
         Me.Label82.Text = "Label82"
         '
         'GroupBox12
         '
-        Me.GroupBox12.Controls.Add(Me.Label84)
-        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.GroupBox12.Location = New System.Drawing.Point(578, 8)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox12.TabIndex = 46
+        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.TabIndex = 47
         Me.GroupBox12.Text = "GroupBox12"
         Me.GroupBox12.Visible = False
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(8, 20)
+        Me.Label84.Location = New System.Drawing.Point(698, 397)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
-        Me.Label84.TabIndex = 0
+        Me.Label84.TabIndex = 48
         Me.Label84.Text = "Label84"
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(134, 20)
+        Me.Label85.Location = New System.Drawing.Point(824, 397)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 1
+        Me.Label85.TabIndex = 49
         Me.Label85.Text = "Label85"
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(508, 397)
+        Me.Label83.Location = New System.Drawing.Point(8, 463)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 47
+        Me.Label83.TabIndex = 50
         Me.Label83.Text = "Label83"
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(634, 397)
+        Me.Label86.Location = New System.Drawing.Point(134, 463)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 48
+        Me.Label86.TabIndex = 51
         Me.Label86.Text = "Label86"
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(760, 397)
+        Me.Button20.Location = New System.Drawing.Point(260, 463)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 49
+        Me.Button20.TabIndex = 52
         Me.Button20.Text = "Button20"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(866, 397)
+        Me.Button21.Location = New System.Drawing.Point(366, 463)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 50
+        Me.Button21.TabIndex = 53
         Me.Button21.Text = "Button21"
         '
         'GroupBox13
         '
-        Me.GroupBox13.Controls.Add(Me.Label88)
         Me.GroupBox13.Controls.Add(Me.TextBox14)
-        Me.GroupBox13.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox13.Location = New System.Drawing.Point(784, 8)
         Me.GroupBox13.Name = "GroupBox13"
-        Me.GroupBox13.Size = New System.Drawing.Size(292, 48)
-        Me.GroupBox13.TabIndex = 51
+        Me.GroupBox13.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox13.TabIndex = 54
         Me.GroupBox13.Text = "GroupBox13"
         Me.GroupBox13.Visible = False
         '
-        'Label88
-        '
-        Me.Label88.Location = New System.Drawing.Point(8, 20)
-        Me.Label88.Name = "Label88"
-        Me.Label88.Size = New System.Drawing.Size(120, 20)
-        Me.Label88.TabIndex = 0
-        Me.Label88.Text = "Label88"
-        '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox14.Location = New System.Drawing.Point(8, 20)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox14.TabIndex = 1
+        Me.TextBox14.TabIndex = 0
         '
         'ListBox11
         '
-        Me.ListBox11.Location = New System.Drawing.Point(8, 557)
+        Me.ListBox11.Location = New System.Drawing.Point(648, 515)
         Me.ListBox11.Name = "ListBox11"
         Me.ListBox11.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox11.TabIndex = 52
+        Me.ListBox11.TabIndex = 55
         Me.ListBox11.Visible = False
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 451)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(472, 463)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 53
+        Me.DateTimePicker2.TabIndex = 56
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(164, 451)
+        Me.Label87.Location = New System.Drawing.Point(628, 463)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 54
+        Me.Label87.TabIndex = 57
         Me.Label87.Text = "Label87"
+        '
+        'Label88
+        '
+        Me.Label88.Location = New System.Drawing.Point(754, 463)
+        Me.Label88.Name = "Label88"
+        Me.Label88.Size = New System.Drawing.Size(120, 20)
+        Me.Label88.TabIndex = 58
+        Me.Label88.Text = "Label88"
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(290, 451)
+        Me.Label89.Location = New System.Drawing.Point(8, 495)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
-        Me.Label89.TabIndex = 55
+        Me.Label89.TabIndex = 59
         Me.Label89.Text = "Label89"
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(416, 451)
+        Me.Label90.Location = New System.Drawing.Point(134, 495)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 56
+        Me.Label90.TabIndex = 60
         Me.Label90.Text = "Label90"
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(542, 451)
+        Me.PictureBox2.Location = New System.Drawing.Point(260, 495)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 57
+        Me.PictureBox2.TabIndex = 61
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(648, 451)
+        Me.ComboBox5.Location = New System.Drawing.Point(366, 495)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 58
+        Me.ComboBox5.TabIndex = 62
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(804, 451)
+        Me.Label91.Location = New System.Drawing.Point(522, 495)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
-        Me.Label91.TabIndex = 59
+        Me.Label91.TabIndex = 63
         Me.Label91.Text = "Label91"
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(8, 537)
+        Me.TextBox13.Location = New System.Drawing.Point(648, 495)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox13.TabIndex = 60
+        Me.TextBox13.TabIndex = 64
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(164, 537)
+        Me.Label92.Location = New System.Drawing.Point(804, 495)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
-        Me.Label92.TabIndex = 61
+        Me.Label92.TabIndex = 65
         Me.Label92.Text = "Label92"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 537)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 581)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 62
+        Me.DateTimePicker1.TabIndex = 66
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(306, 8)
+        Me.GroupBox23.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 63
+        Me.GroupBox23.TabIndex = 67
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -1044,429 +1040,429 @@ Partial Class Form12
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(446, 537)
+        Me.Button51.Location = New System.Drawing.Point(164, 581)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 64
+        Me.Button51.TabIndex = 68
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(552, 537)
+        Me.Label218.Location = New System.Drawing.Point(270, 581)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 65
+        Me.Label218.TabIndex = 69
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(678, 537)
+        Me.Label186.Location = New System.Drawing.Point(396, 581)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 66
+        Me.Label186.TabIndex = 70
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(804, 537)
+        Me.Label185.Location = New System.Drawing.Point(522, 581)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 67
+        Me.Label185.TabIndex = 71
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(8, 569)
+        Me.Label191.Location = New System.Drawing.Point(648, 581)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 68
+        Me.Label191.TabIndex = 72
         Me.Label191.Text = "Label191"
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(134, 569)
+        Me.RadioButton1.Location = New System.Drawing.Point(774, 581)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton1.TabIndex = 69
+        Me.RadioButton1.TabIndex = 73
         Me.RadioButton1.Text = "RadioButton1"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(280, 569)
+        Me.ComboBox19.Location = New System.Drawing.Point(8, 613)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 70
+        Me.ComboBox19.TabIndex = 74
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(436, 569)
+        Me.Label47.Location = New System.Drawing.Point(164, 613)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 71
+        Me.Label47.TabIndex = 75
         Me.Label47.Text = "Label47"
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(562, 569)
+        Me.Label46.Location = New System.Drawing.Point(290, 613)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 72
+        Me.Label46.TabIndex = 76
         Me.Label46.Text = "Label46"
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(688, 569)
+        Me.Label98.Location = New System.Drawing.Point(416, 613)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 73
+        Me.Label98.TabIndex = 77
         Me.Label98.Text = "Label98"
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(814, 569)
+        Me.Label95.Location = New System.Drawing.Point(542, 613)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 74
+        Me.Label95.TabIndex = 78
         Me.Label95.Text = "Label95"
         '
         'Label101
         '
-        Me.Label101.Location = New System.Drawing.Point(8, 596)
+        Me.Label101.Location = New System.Drawing.Point(668, 613)
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
-        Me.Label101.TabIndex = 75
+        Me.Label101.TabIndex = 79
         Me.Label101.Text = "Label101"
         '
         'Label102
         '
-        Me.Label102.Location = New System.Drawing.Point(134, 596)
+        Me.Label102.Location = New System.Drawing.Point(794, 613)
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(120, 20)
-        Me.Label102.TabIndex = 76
+        Me.Label102.TabIndex = 80
         Me.Label102.Text = "Label102"
         '
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"آجل", "نقدي"})
-        Me.ComboBox1.Location = New System.Drawing.Point(260, 596)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 640)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 77
+        Me.ComboBox1.TabIndex = 81
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(698, 927)
+        Me.ListBox2.Location = New System.Drawing.Point(698, 971)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 78
+        Me.ListBox2.TabIndex = 82
         Me.ListBox2.Visible = False
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(416, 596)
+        Me.Label29.Location = New System.Drawing.Point(164, 640)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 79
+        Me.Label29.TabIndex = 83
         Me.Label29.Text = ""
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(542, 596)
+        Me.Label28.Location = New System.Drawing.Point(290, 640)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 80
+        Me.Label28.TabIndex = 84
         Me.Label28.Text = "Label28"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(668, 596)
+        Me.TextBox7.Location = New System.Drawing.Point(416, 640)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 81
+        Me.TextBox7.TabIndex = 85
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(824, 596)
+        Me.Label27.Location = New System.Drawing.Point(572, 640)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 82
+        Me.Label27.TabIndex = 86
         Me.Label27.Text = "Label27"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 623)
+        Me.TextBox6.Location = New System.Drawing.Point(698, 640)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 83
+        Me.TextBox6.TabIndex = 87
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(164, 623)
+        Me.Label26.Location = New System.Drawing.Point(854, 640)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 84
+        Me.Label26.TabIndex = 88
         Me.Label26.Text = "Label26"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(290, 623)
+        Me.Label24.Location = New System.Drawing.Point(8, 667)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 85
+        Me.Label24.TabIndex = 89
         Me.Label24.Text = ""
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(416, 623)
+        Me.Label23.Location = New System.Drawing.Point(134, 667)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 86
+        Me.Label23.TabIndex = 90
         Me.Label23.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(542, 623)
+        Me.Label22.Location = New System.Drawing.Point(260, 667)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 87
+        Me.Label22.TabIndex = 91
         Me.Label22.Text = ""
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(668, 623)
+        Me.Label21.Location = New System.Drawing.Point(386, 667)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 88
+        Me.Label21.TabIndex = 92
         Me.Label21.Text = "Label21"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(794, 623)
+        Me.Label20.Location = New System.Drawing.Point(512, 667)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 89
+        Me.Label20.TabIndex = 93
         Me.Label20.Text = "Label20"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 649)
+        Me.Label19.Location = New System.Drawing.Point(638, 667)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 90
+        Me.Label19.TabIndex = 94
         Me.Label19.Text = "Label19"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(134, 649)
+        Me.Label17.Location = New System.Drawing.Point(764, 667)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 91
+        Me.Label17.TabIndex = 95
         Me.Label17.Text = "Label17"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(260, 649)
+        Me.Label16.Location = New System.Drawing.Point(8, 693)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 92
+        Me.Label16.TabIndex = 96
         Me.Label16.Text = "Label16"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(386, 649)
+        Me.Label15.Location = New System.Drawing.Point(134, 693)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 93
+        Me.Label15.TabIndex = 97
         Me.Label15.Text = "Label15"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(512, 649)
+        Me.Label14.Location = New System.Drawing.Point(260, 693)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 94
+        Me.Label14.TabIndex = 98
         Me.Label14.Text = "Label14"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(638, 649)
+        Me.Label13.Location = New System.Drawing.Point(386, 693)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 95
+        Me.Label13.TabIndex = 99
         Me.Label13.Text = "Label13"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(764, 649)
+        Me.Label18.Location = New System.Drawing.Point(512, 693)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 96
+        Me.Label18.TabIndex = 100
         Me.Label18.Text = "Label18"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 675)
+        Me.Label12.Location = New System.Drawing.Point(638, 693)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 97
+        Me.Label12.TabIndex = 101
         Me.Label12.Text = "Label12"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 675)
+        Me.Label11.Location = New System.Drawing.Point(764, 693)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 98
+        Me.Label11.TabIndex = 102
         Me.Label11.Text = "Label11"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(260, 675)
+        Me.Label10.Location = New System.Drawing.Point(8, 719)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 99
+        Me.Label10.TabIndex = 103
         Me.Label10.Text = "Label10"
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(386, 675)
+        Me.Label9.Location = New System.Drawing.Point(134, 719)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 100
+        Me.Label9.TabIndex = 104
         Me.Label9.Text = "Label9"
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 701)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 745)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 101
+        Me.DataGrid1.TabIndex = 105
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(774, 701)
+        Me.Label8.Location = New System.Drawing.Point(774, 745)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 102
+        Me.Label8.TabIndex = 106
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(8, 907)
+        Me.Label7.Location = New System.Drawing.Point(8, 951)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 103
+        Me.Label7.TabIndex = 107
         Me.Label7.Text = "Label7"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 907)
+        Me.TextBox4.Location = New System.Drawing.Point(134, 951)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 104
+        Me.TextBox4.TabIndex = 108
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(290, 907)
+        Me.Label6.Location = New System.Drawing.Point(290, 951)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 105
+        Me.Label6.TabIndex = 109
         Me.Label6.Text = "Label6"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(416, 907)
+        Me.TextBox3.Location = New System.Drawing.Point(416, 951)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 106
+        Me.TextBox3.TabIndex = 110
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(572, 907)
+        Me.Label5.Location = New System.Drawing.Point(572, 951)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 107
+        Me.Label5.TabIndex = 111
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(698, 907)
+        Me.TextBox2.Location = New System.Drawing.Point(698, 951)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 108
+        Me.TextBox2.TabIndex = 112
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(854, 907)
+        Me.Label4.Location = New System.Drawing.Point(854, 951)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 109
+        Me.Label4.TabIndex = 113
         Me.Label4.Text = "Label4"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 933)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 977)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 110
+        Me.TextBox1.TabIndex = 114
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(164, 933)
+        Me.Label3.Location = New System.Drawing.Point(164, 977)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 111
+        Me.Label3.TabIndex = 115
         Me.Label3.Text = "Label3"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(290, 933)
+        Me.ListBox3.Location = New System.Drawing.Point(290, 977)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 112
+        Me.ListBox3.TabIndex = 116
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(496, 933)
+        Me.TextBox5.Location = New System.Drawing.Point(496, 977)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 113
+        Me.TextBox5.TabIndex = 117
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(652, 933)
+        Me.TextBox8.Location = New System.Drawing.Point(652, 977)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 114
+        Me.TextBox8.TabIndex = 118
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(808, 933)
+        Me.Label30.Location = New System.Drawing.Point(808, 977)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 115
+        Me.Label30.TabIndex = 119
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 1034)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 1078)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 116
+        Me.ComboBox2.TabIndex = 120
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(164, 1034)
+        Me.ListBox4.Location = New System.Drawing.Point(164, 1078)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 117
+        Me.ListBox4.TabIndex = 121
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(370, 1034)
+        Me.ListBox6.Location = New System.Drawing.Point(370, 1078)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 118
+        Me.ListBox6.TabIndex = 122
         '
         'MainMenu1
         '
@@ -1514,230 +1510,230 @@ Partial Class Form12
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(576, 1034)
+        Me.Label44.Location = New System.Drawing.Point(576, 1078)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 119
+        Me.Label44.TabIndex = 123
         Me.Label44.Text = "Label44"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(702, 1034)
+        Me.Label1.Location = New System.Drawing.Point(702, 1078)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 120
+        Me.Label1.TabIndex = 124
         Me.Label1.Text = "Label1"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(828, 1034)
+        Me.Label48.Location = New System.Drawing.Point(828, 1078)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 121
+        Me.Label48.TabIndex = 125
         Me.Label48.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(8, 1135)
+        Me.Label49.Location = New System.Drawing.Point(8, 1179)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 122
+        Me.Label49.TabIndex = 126
         Me.Label49.Text = "Label49"
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(134, 1135)
+        Me.Label2.Location = New System.Drawing.Point(134, 1179)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 123
+        Me.Label2.TabIndex = 127
         Me.Label2.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(260, 1135)
+        Me.Label45.Location = New System.Drawing.Point(260, 1179)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 124
+        Me.Label45.TabIndex = 128
         Me.Label45.Text = "Label45"
         '
         'GroupBox1
         '
-        Me.GroupBox1.Location = New System.Drawing.Point(386, 1135)
+        Me.GroupBox1.Location = New System.Drawing.Point(386, 1179)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox1.TabIndex = 125
+        Me.GroupBox1.TabIndex = 129
         Me.GroupBox1.Text = "GroupBox1"
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(592, 1135)
+        Me.ListBox5.Location = New System.Drawing.Point(592, 1179)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 126
+        Me.ListBox5.TabIndex = 130
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(798, 1135)
+        Me.ComboBox3.Location = New System.Drawing.Point(798, 1179)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 127
+        Me.ComboBox3.TabIndex = 131
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(8, 1236)
+        Me.Label34.Location = New System.Drawing.Point(8, 1280)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 128
+        Me.Label34.TabIndex = 132
         Me.Label34.Text = "Label34"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(134, 1236)
+        Me.TextBox9.Location = New System.Drawing.Point(134, 1280)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 129
+        Me.TextBox9.TabIndex = 133
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(290, 1236)
+        Me.Label51.Location = New System.Drawing.Point(290, 1280)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 130
+        Me.Label51.TabIndex = 134
         Me.Label51.Text = "Label51"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(416, 1236)
+        Me.Label36.Location = New System.Drawing.Point(416, 1280)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 131
+        Me.Label36.TabIndex = 135
         Me.Label36.Text = "Label36"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(542, 1236)
+        Me.Label35.Location = New System.Drawing.Point(542, 1280)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 132
+        Me.Label35.TabIndex = 136
         Me.Label35.Text = "Label35"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(668, 1236)
+        Me.Label56.Location = New System.Drawing.Point(668, 1280)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 133
+        Me.Label56.TabIndex = 137
         Me.Label56.Text = "Label56"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(794, 1236)
+        Me.TextBox11.Location = New System.Drawing.Point(794, 1280)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox11.TabIndex = 134
+        Me.TextBox11.TabIndex = 138
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(8, 1262)
+        Me.Label57.Location = New System.Drawing.Point(8, 1306)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 135
+        Me.Label57.TabIndex = 139
         Me.Label57.Text = "Label57"
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(134, 1262)
+        Me.TextBox12.Location = New System.Drawing.Point(134, 1306)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox12.TabIndex = 136
+        Me.TextBox12.TabIndex = 140
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(290, 1262)
+        Me.Label58.Location = New System.Drawing.Point(290, 1306)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 137
+        Me.Label58.TabIndex = 141
         Me.Label58.Text = "Label58"
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(416, 1262)
+        Me.Label59.Location = New System.Drawing.Point(416, 1306)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 138
+        Me.Label59.TabIndex = 142
         Me.Label59.Text = "Label59"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(542, 1262)
+        Me.Button16.Location = New System.Drawing.Point(542, 1306)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 139
+        Me.Button16.TabIndex = 143
         Me.Button16.Text = "Button16"
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(648, 1262)
+        Me.Button15.Location = New System.Drawing.Point(648, 1306)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
-        Me.Button15.TabIndex = 140
+        Me.Button15.TabIndex = 144
         Me.Button15.Text = "Button15"
         '
         'GroupBox2
         '
-        Me.GroupBox2.Location = New System.Drawing.Point(428, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(130, 8)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox2.TabIndex = 141
+        Me.GroupBox2.TabIndex = 145
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(754, 1262)
+        Me.Label40.Location = New System.Drawing.Point(754, 1306)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 142
+        Me.Label40.TabIndex = 146
         Me.Label40.Text = "Label40"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(8, 1294)
+        Me.Label39.Location = New System.Drawing.Point(8, 1338)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 143
+        Me.Label39.TabIndex = 147
         Me.Label39.Text = "Label39"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(134, 1294)
+        Me.Label38.Location = New System.Drawing.Point(134, 1338)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 144
+        Me.Label38.TabIndex = 148
         Me.Label38.Text = ""
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(260, 1294)
+        Me.Label50.Location = New System.Drawing.Point(260, 1338)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 145
+        Me.Label50.TabIndex = 149
         Me.Label50.Text = "Label50"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(386, 1294)
+        Me.Button18.Location = New System.Drawing.Point(386, 1338)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 146
+        Me.Button18.TabIndex = 150
         Me.Button18.Text = "Button18"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(492, 1294)
+        Me.Button17.Location = New System.Drawing.Point(492, 1338)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 147
+        Me.Button17.TabIndex = 151
         Me.Button17.Text = "Button17"
         '
         'GroupBox3
@@ -1747,10 +1743,10 @@ Partial Class Form12
         Me.GroupBox3.Controls.Add(Me.ListBox9)
         Me.GroupBox3.Controls.Add(Me.ListBox10)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
-        Me.GroupBox3.Location = New System.Drawing.Point(634, 8)
+        Me.GroupBox3.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(216, 277)
-        Me.GroupBox3.TabIndex = 148
+        Me.GroupBox3.TabIndex = 152
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
@@ -1792,108 +1788,108 @@ Partial Class Form12
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(598, 1294)
+        Me.Label43.Location = New System.Drawing.Point(598, 1338)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 149
+        Me.Label43.TabIndex = 153
         Me.Label43.Text = "Label43"
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(724, 1294)
+        Me.Label41.Location = New System.Drawing.Point(724, 1338)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 150
+        Me.Label41.TabIndex = 154
         Me.Label41.Text = "Label41"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(850, 1294)
+        Me.Label42.Location = New System.Drawing.Point(850, 1338)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 151
+        Me.Label42.TabIndex = 155
         Me.Label42.Text = "Label42"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(8, 1326)
+        Me.Label31.Location = New System.Drawing.Point(8, 1370)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 152
+        Me.Label31.TabIndex = 156
         Me.Label31.Text = "Label31"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(134, 1326)
+        Me.Button14.Location = New System.Drawing.Point(134, 1370)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 153
+        Me.Button14.TabIndex = 157
         Me.Button14.Text = "Button14"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(240, 1326)
+        Me.Button13.Location = New System.Drawing.Point(240, 1370)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 154
+        Me.Button13.TabIndex = 158
         Me.Button13.Text = "Button13"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(346, 1326)
+        Me.Button12.Location = New System.Drawing.Point(346, 1370)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 155
+        Me.Button12.TabIndex = 159
         Me.Button12.Text = "Button12"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Location = New System.Drawing.Point(452, 1326)
+        Me.GroupBox4.Location = New System.Drawing.Point(452, 1370)
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox4.TabIndex = 156
+        Me.GroupBox4.TabIndex = 160
         Me.GroupBox4.Text = "GroupBox4"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(658, 1326)
+        Me.Label32.Location = New System.Drawing.Point(658, 1370)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 157
+        Me.Label32.TabIndex = 161
         Me.Label32.Text = "Label32"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(784, 1326)
+        Me.Label33.Location = New System.Drawing.Point(784, 1370)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 158
+        Me.Label33.TabIndex = 162
         Me.Label33.Text = "Label33"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(8, 1392)
+        Me.Label37.Location = New System.Drawing.Point(8, 1436)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 159
+        Me.Label37.TabIndex = 163
         Me.Label37.Text = "Label37"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(134, 1392)
+        Me.Button11.Location = New System.Drawing.Point(134, 1436)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 160
+        Me.Button11.TabIndex = 164
         Me.Button11.Text = "Button11"
         '
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.Label53)
         Me.GroupBox5.Controls.Add(Me.Button10)
-        Me.GroupBox5.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(558, 8)
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
-        Me.GroupBox5.TabIndex = 161
+        Me.GroupBox5.TabIndex = 165
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
@@ -1915,27 +1911,28 @@ Partial Class Form12
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(240, 1392)
+        Me.Label52.Location = New System.Drawing.Point(240, 1436)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 162
+        Me.Label52.TabIndex = 166
         Me.Label52.Text = "Label52"
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(366, 1392)
+        Me.Label54.Location = New System.Drawing.Point(366, 1436)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 163
+        Me.Label54.TabIndex = 167
         Me.Label54.Text = "Label54"
         '
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.Label55)
-        Me.GroupBox6.Location = New System.Drawing.Point(256, 8)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox6.TabIndex = 164
+        Me.GroupBox6.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox6.TabIndex = 168
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
@@ -1947,54 +1944,55 @@ Partial Class Form12
         Me.Label55.TabIndex = 0
         Me.Label55.Text = "Label55"
         '
+        'Button8
+        '
+        Me.Button8.Location = New System.Drawing.Point(134, 20)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(100, 26)
+        Me.Button8.TabIndex = 1
+        Me.Button8.Text = "Button8"
+        '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(492, 1392)
+        Me.Label60.Location = New System.Drawing.Point(492, 1436)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 165
+        Me.Label60.TabIndex = 169
         Me.Label60.Text = "Label60"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(618, 1392)
+        Me.Label61.Location = New System.Drawing.Point(618, 1436)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 166
+        Me.Label61.TabIndex = 170
         Me.Label61.Text = "Label61"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(744, 1392)
+        Me.Label62.Location = New System.Drawing.Point(744, 1436)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 167
+        Me.Label62.TabIndex = 171
         Me.Label62.Text = "Label62"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(870, 1392)
+        Me.Button9.Location = New System.Drawing.Point(870, 1436)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 168
+        Me.Button9.TabIndex = 172
         Me.Button9.Text = "Button9"
-        '
-        'Button8
-        '
-        Me.Button8.Location = New System.Drawing.Point(8, 1424)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 169
-        Me.Button8.Text = "Button8"
         '
         'GroupBox7
         '
         Me.GroupBox7.Controls.Add(Me.Label64)
         Me.GroupBox7.Controls.Add(Me.Label65)
-        Me.GroupBox7.Location = New System.Drawing.Point(398, 8)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Location = New System.Drawing.Point(256, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox7.TabIndex = 170
+        Me.GroupBox7.Size = New System.Drawing.Size(262, 80)
+        Me.GroupBox7.TabIndex = 173
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
@@ -2014,84 +2012,84 @@ Partial Class Form12
         Me.Label65.TabIndex = 1
         Me.Label65.Text = "Label65"
         '
+        'Button5
+        '
+        Me.Button5.Location = New System.Drawing.Point(8, 46)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(100, 26)
+        Me.Button5.TabIndex = 2
+        Me.Button5.Text = "Button5"
+        '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(114, 1424)
+        Me.Label63.Location = New System.Drawing.Point(8, 1468)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 171
+        Me.Label63.TabIndex = 174
         Me.Label63.Text = "Label63"
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(240, 1424)
+        Me.Label66.Location = New System.Drawing.Point(134, 1468)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 172
+        Me.Label66.TabIndex = 175
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(366, 1424)
+        Me.Label67.Location = New System.Drawing.Point(260, 1468)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 173
+        Me.Label67.TabIndex = 176
         Me.Label67.Text = "Label67"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(492, 1424)
+        Me.Button7.Location = New System.Drawing.Point(386, 1468)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 174
+        Me.Button7.TabIndex = 177
         Me.Button7.Text = "Button7"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(598, 1424)
+        Me.Button6.Location = New System.Drawing.Point(492, 1468)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 175
+        Me.Button6.TabIndex = 178
         Me.Button6.Text = "Button6"
-        '
-        'Button5
-        '
-        Me.Button5.Location = New System.Drawing.Point(704, 1424)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 176
-        Me.Button5.Text = "Button5"
         '
         'GroupBox8
         '
-        Me.GroupBox8.Location = New System.Drawing.Point(8, 1456)
+        Me.GroupBox8.Location = New System.Drawing.Point(598, 1468)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox8.TabIndex = 177
+        Me.GroupBox8.TabIndex = 179
         Me.GroupBox8.Text = "GroupBox8"
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(214, 1456)
+        Me.Label68.Location = New System.Drawing.Point(804, 1468)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 178
+        Me.Label68.TabIndex = 180
         Me.Label68.Text = "Label68"
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(340, 1456)
+        Me.Label69.Location = New System.Drawing.Point(8, 1534)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 179
+        Me.Label69.TabIndex = 181
         Me.Label69.Text = "Label69"
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(466, 1456)
+        Me.Label70.Location = New System.Drawing.Point(134, 1534)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 180
+        Me.Label70.TabIndex = 182
         Me.Label70.Text = "Label70"
         '
         'ToolTip1
@@ -2163,14 +2161,18 @@ Partial Class Form12
         Me.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Label82)
+        Me.Controls.Add(Me.Label84)
+        Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label83)
         Me.Controls.Add(Me.Label86)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Button21)
         Me.Controls.Add(Me.DateTimePicker2)
         Me.Controls.Add(Me.Label87)
+        Me.Controls.Add(Me.Label88)
         Me.Controls.Add(Me.Label89)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.PictureBox2)
@@ -2279,13 +2281,11 @@ Partial Class Form12
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button8)
         Me.Controls.Add(Me.Label63)
         Me.Controls.Add(Me.Label66)
         Me.Controls.Add(Me.Label67)
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.GroupBox8)
         Me.Controls.Add(Me.Label68)
         Me.Controls.Add(Me.Label69)

@@ -146,10 +146,6 @@ Partial Class Form120
         Me.Column19 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
-        Me.ListView1 = New System.Windows.Forms.ListView()
-        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
-        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
-        Me.ListBox1 = New System.Windows.Forms.ListBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.TextBox6 = New System.Windows.Forms.TextBox()
@@ -211,7 +207,11 @@ Partial Class Form120
         Me.Label185 = New System.Windows.Forms.Label()
         Me.Label191 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
         Me.Label1 = New System.Windows.Forms.Label()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
         Me.ComboBox29 = New System.Windows.Forms.ComboBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.MenuStrip2 = New System.Windows.Forms.MenuStrip()
@@ -783,13 +783,11 @@ Partial Class Form120
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.TextBox10)
-        Me.GroupBox3.Controls.Add(Me.ListView1)
-        Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Controls.Add(Me.Button2)
         Me.GroupBox3.Controls.Add(Me.Button3)
-        Me.GroupBox3.Location = New System.Drawing.Point(8, 33)
+        Me.GroupBox3.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(934, 210)
+        Me.GroupBox3.Size = New System.Drawing.Size(272, 86)
         Me.GroupBox3.TabIndex = 40
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
@@ -801,47 +799,20 @@ Partial Class Form120
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
         Me.TextBox10.TabIndex = 0
         '
-        'ListView1
-        '
-        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(164, 20)
-        Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(450, 150)
-        Me.ListView1.TabIndex = 1
-        '
-        'ColumnHeader1
-        '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
-        Me.ColumnHeader1.Width = 100
-        '
-        'ColumnHeader2
-        '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
-        Me.ColumnHeader2.Width = 100
-        '
-        'ListBox1
-        '
-        Me.ListBox1.Location = New System.Drawing.Point(620, 20)
-        Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 2
-        '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(826, 20)
+        Me.Button2.Location = New System.Drawing.Point(164, 20)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 3
+        Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(8, 176)
+        Me.Button3.Location = New System.Drawing.Point(8, 52)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 4
+        Me.Button3.TabIndex = 2
         Me.Button3.Text = "Button3"
         '
         'TextBox6
@@ -1136,7 +1107,7 @@ Partial Class Form120
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button1)
-        Me.GroupBox23.Location = New System.Drawing.Point(8, 33)
+        Me.GroupBox23.Location = New System.Drawing.Point(492, 33)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 56
@@ -1206,27 +1177,54 @@ Partial Class Form120
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox1.TabIndex = 63
         '
+        'ListView1
+        '
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.HideSelection = False
+        Me.ListView1.Location = New System.Drawing.Point(366, 1108)
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(450, 150)
+        Me.ListView1.TabIndex = 64
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Width = 100
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Width = 100
+        '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(366, 1108)
+        Me.Label1.Location = New System.Drawing.Point(822, 1108)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 64
+        Me.Label1.TabIndex = 65
         Me.Label1.Text = "Label1"
+        '
+        'ListBox1
+        '
+        Me.ListBox1.Location = New System.Drawing.Point(8, 1264)
+        Me.ListBox1.Name = "ListBox1"
+        Me.ListBox1.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox1.TabIndex = 66
         '
         'ComboBox29
         '
-        Me.ComboBox29.Location = New System.Drawing.Point(492, 1108)
+        Me.ComboBox29.Location = New System.Drawing.Point(214, 1264)
         Me.ComboBox29.Name = "ComboBox29"
         Me.ComboBox29.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox29.TabIndex = 65
+        Me.ComboBox29.TabIndex = 67
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(648, 1108)
+        Me.ComboBox1.Location = New System.Drawing.Point(370, 1264)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 66
+        Me.ComboBox1.TabIndex = 68
         '
         'MenuStrip2
         '
@@ -1234,7 +1232,7 @@ Partial Class Form120
         Me.MenuStrip2.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip2.Name = "MenuStrip2"
         Me.MenuStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip2.TabIndex = 67
+        Me.MenuStrip2.TabIndex = 69
         '
         'ToolStripTextBox1
         '
@@ -1348,10 +1346,10 @@ Partial Class Form120
         '
         'ButtonX11
         '
-        Me.ButtonX11.Location = New System.Drawing.Point(804, 1108)
+        Me.ButtonX11.Location = New System.Drawing.Point(526, 1264)
         Me.ButtonX11.Name = "ButtonX11"
         Me.ButtonX11.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX11.TabIndex = 68
+        Me.ButtonX11.TabIndex = 70
         Me.ButtonX11.Text = "ButtonX11"
         '
         'OpenFileDialog1
@@ -1455,7 +1453,9 @@ Partial Class Form120
         Me.Controls.Add(Me.Label185)
         Me.Controls.Add(Me.Label191)
         Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.ComboBox29)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.ButtonX11)

@@ -235,7 +235,6 @@ Partial Class Form130
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
@@ -253,6 +252,7 @@ Partial Class Form130
         Me.DateTimePicker3 = New System.Windows.Forms.DateTimePicker()
         Me.Label34 = New System.Windows.Forms.Label()
         Me.Label41 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.ComboBox5 = New System.Windows.Forms.ComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ComboBox14 = New System.Windows.Forms.ComboBox()
@@ -1344,10 +1344,9 @@ Partial Class Form130
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(404, 58)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
         Me.Panel3.TabIndex = 78
         Me.Panel3.Visible = False
         '
@@ -1365,14 +1364,6 @@ Partial Class Form130
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 38)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
         '
         'ListView1
         '
@@ -1496,110 +1487,118 @@ Partial Class Form130
         Me.Label41.TabIndex = 91
         Me.Label41.Text = "Label41"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(416, 1179)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 92
+        Me.Button1.Text = "Button1"
+        '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(416, 1179)
+        Me.ComboBox5.Location = New System.Drawing.Point(522, 1179)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 92
+        Me.ComboBox5.TabIndex = 93
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(572, 1179)
+        Me.Label2.Location = New System.Drawing.Point(678, 1179)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 93
+        Me.Label2.TabIndex = 94
         Me.Label2.Text = "Label2"
         '
         'ComboBox14
         '
-        Me.ComboBox14.Location = New System.Drawing.Point(698, 1179)
+        Me.ComboBox14.Location = New System.Drawing.Point(804, 1179)
         Me.ComboBox14.Name = "ComboBox14"
         Me.ComboBox14.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox14.TabIndex = 94
+        Me.ComboBox14.TabIndex = 95
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(854, 1179)
+        Me.Label14.Location = New System.Drawing.Point(8, 1211)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 95
+        Me.Label14.TabIndex = 96
         Me.Label14.Text = "Label14"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 1206)
+        Me.ComboBox2.Location = New System.Drawing.Point(134, 1211)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 96
+        Me.ComboBox2.TabIndex = 97
         '
         'ComboBox12
         '
-        Me.ComboBox12.Location = New System.Drawing.Point(164, 1206)
+        Me.ComboBox12.Location = New System.Drawing.Point(290, 1211)
         Me.ComboBox12.Name = "ComboBox12"
         Me.ComboBox12.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox12.TabIndex = 97
+        Me.ComboBox12.TabIndex = 98
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(320, 1206)
+        Me.ComboBox11.Location = New System.Drawing.Point(446, 1211)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox11.TabIndex = 98
+        Me.ComboBox11.TabIndex = 99
         '
         'ComboBox13
         '
-        Me.ComboBox13.Location = New System.Drawing.Point(476, 1206)
+        Me.ComboBox13.Location = New System.Drawing.Point(602, 1211)
         Me.ComboBox13.Name = "ComboBox13"
         Me.ComboBox13.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox13.TabIndex = 99
+        Me.ComboBox13.TabIndex = 100
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(632, 1206)
+        Me.TextBox13.Location = New System.Drawing.Point(758, 1211)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox13.TabIndex = 100
+        Me.TextBox13.TabIndex = 101
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(788, 1206)
+        Me.Label15.Location = New System.Drawing.Point(8, 1238)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 101
+        Me.Label15.TabIndex = 102
         Me.Label15.Text = "Label15"
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(8, 1233)
+        Me.TextBox14.Location = New System.Drawing.Point(134, 1238)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox14.TabIndex = 102
+        Me.TextBox14.TabIndex = 103
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(164, 1233)
+        Me.Label16.Location = New System.Drawing.Point(290, 1238)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 103
+        Me.Label16.TabIndex = 104
         Me.Label16.Text = "Label16"
         '
         'Panel4
         '
-        Me.Panel4.Location = New System.Drawing.Point(290, 1233)
+        Me.Panel4.Location = New System.Drawing.Point(416, 1238)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(200, 40)
-        Me.Panel4.TabIndex = 104
+        Me.Panel4.TabIndex = 105
         '
         'ListView4
         '
         Me.ListView4.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader7, Me.ColumnHeader8})
         Me.ListView4.FullRowSelect = True
         Me.ListView4.HideSelection = False
-        Me.ListView4.Location = New System.Drawing.Point(496, 1233)
+        Me.ListView4.Location = New System.Drawing.Point(8, 1284)
         Me.ListView4.Name = "ListView4"
         Me.ListView4.Size = New System.Drawing.Size(450, 150)
-        Me.ListView4.TabIndex = 105
+        Me.ListView4.TabIndex = 106
         '
         'ColumnHeader7
         '
@@ -1616,10 +1615,10 @@ Partial Class Form130
         Me.ListView5.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader5, Me.ColumnHeader6})
         Me.ListView5.FullRowSelect = True
         Me.ListView5.HideSelection = False
-        Me.ListView5.Location = New System.Drawing.Point(8, 1389)
+        Me.ListView5.Location = New System.Drawing.Point(464, 1284)
         Me.ListView5.Name = "ListView5"
         Me.ListView5.Size = New System.Drawing.Size(450, 150)
-        Me.ListView5.TabIndex = 106
+        Me.ListView5.TabIndex = 107
         '
         'ColumnHeader5
         '
@@ -1633,25 +1632,25 @@ Partial Class Form130
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(464, 1389)
+        Me.TextBox15.Location = New System.Drawing.Point(8, 1440)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox15.TabIndex = 107
+        Me.TextBox15.TabIndex = 108
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(620, 1389)
+        Me.Label17.Location = New System.Drawing.Point(164, 1440)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 108
+        Me.Label17.TabIndex = 109
         Me.Label17.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(746, 1389)
+        Me.Label20.Location = New System.Drawing.Point(290, 1440)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 109
+        Me.Label20.TabIndex = 110
         Me.Label20.Text = ""
         '
         'OpenFileDialog1
@@ -1757,6 +1756,7 @@ Partial Class Form130
         Me.Controls.Add(Me.DateTimePicker3)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.Label41)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.ComboBox5)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.ComboBox14)

@@ -40,8 +40,8 @@ Partial Class Form14
         Me.Label78 = New System.Windows.Forms.Label()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
@@ -92,15 +92,15 @@ Partial Class Form14
         Me.DataGrid1 = New System.Windows.Forms.DataGrid()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label28 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.Label28 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label36 = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label36 = New System.Windows.Forms.Label()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label31 = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
@@ -108,10 +108,10 @@ Partial Class Form14
         Me.Label37 = New System.Windows.Forms.Label()
         Me.Label38 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.Label43 = New System.Windows.Forms.Label()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label42 = New System.Windows.Forms.Label()
         Me.MainMenu1 = New System.Windows.Forms.MainMenu()
         Me.MenuItem8 = New System.Windows.Forms.MenuItem()
@@ -135,9 +135,9 @@ Partial Class Form14
         Me.Label46 = New System.Windows.Forms.Label()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label48 = New System.Windows.Forms.Label()
         Me.Label50 = New System.Windows.Forms.Label()
         Me.Button10 = New System.Windows.Forms.Button()
+        Me.Label48 = New System.Windows.Forms.Label()
         Me.Label49 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label39 = New System.Windows.Forms.Label()
@@ -154,9 +154,9 @@ Partial Class Form14
         Me.ListBox5 = New System.Windows.Forms.ListBox()
         Me.ListBox6 = New System.Windows.Forms.ListBox()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
-        Me.Label60 = New System.Windows.Forms.Label()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Label59 = New System.Windows.Forms.Label()
+        Me.Label60 = New System.Windows.Forms.Label()
         Me.Label61 = New System.Windows.Forms.Label()
         Me.Label62 = New System.Windows.Forms.Label()
         Me.ListBox7 = New System.Windows.Forms.ListBox()
@@ -276,21 +276,12 @@ Partial Class Form14
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 8
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
-        '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
         '
         'Label80
         '
@@ -300,110 +291,116 @@ Partial Class Form14
         Me.Label80.TabIndex = 9
         Me.Label80.Text = "Label80"
         '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(260, 40)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 10
+        Me.Label81.Text = "Label81"
+        '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(260, 40)
+        Me.Button20.Location = New System.Drawing.Point(386, 40)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 10
+        Me.Button20.TabIndex = 11
         Me.Button20.Text = "Button20"
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(366, 40)
+        Me.Label82.Location = New System.Drawing.Point(492, 40)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
-        Me.Label82.TabIndex = 11
+        Me.Label82.TabIndex = 12
         Me.Label82.Text = "Label82"
         '
         'GroupBox12
         '
-        Me.GroupBox12.Controls.Add(Me.Label84)
-        Me.GroupBox12.Controls.Add(Me.Label85)
-        Me.GroupBox12.Location = New System.Drawing.Point(492, 40)
+        Me.GroupBox12.Location = New System.Drawing.Point(618, 40)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox12.TabIndex = 12
+        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.TabIndex = 13
         Me.GroupBox12.Text = "GroupBox12"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(8, 20)
+        Me.Label84.Location = New System.Drawing.Point(824, 40)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
-        Me.Label84.TabIndex = 0
+        Me.Label84.TabIndex = 14
         Me.Label84.Text = "Label84"
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(134, 20)
+        Me.Label85.Location = New System.Drawing.Point(8, 106)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 1
+        Me.Label85.TabIndex = 15
         Me.Label85.Text = "Label85"
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(760, 40)
+        Me.Label87.Location = New System.Drawing.Point(134, 106)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 13
+        Me.Label87.TabIndex = 16
         Me.Label87.Text = "Label87"
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(8, 94)
+        Me.Label86.Location = New System.Drawing.Point(260, 106)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 14
+        Me.Label86.TabIndex = 17
         Me.Label86.Text = "Label86"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(134, 94)
+        Me.Button21.Location = New System.Drawing.Point(386, 106)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 15
+        Me.Button21.TabIndex = 18
         Me.Button21.Text = "Button21"
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(240, 94)
+        Me.Button22.Location = New System.Drawing.Point(492, 106)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
-        Me.Button22.TabIndex = 16
+        Me.Button22.TabIndex = 19
         Me.Button22.Text = "Button22"
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(346, 94)
+        Me.Label83.Location = New System.Drawing.Point(598, 106)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 17
+        Me.Label83.TabIndex = 20
         Me.Label83.Text = "Label83"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(472, 94)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 106)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 18
+        Me.DateTimePicker1.TabIndex = 21
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(628, 94)
+        Me.Label90.Location = New System.Drawing.Point(8, 138)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 19
+        Me.Label90.TabIndex = 22
         Me.Label90.Text = "Label90"
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(150, 8)
+        Me.GroupBox23.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 20
+        Me.GroupBox23.TabIndex = 23
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -417,460 +414,456 @@ Partial Class Form14
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(754, 94)
+        Me.Button51.Location = New System.Drawing.Point(134, 138)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 21
+        Me.Button51.TabIndex = 24
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(860, 94)
+        Me.Label218.Location = New System.Drawing.Point(240, 138)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 22
+        Me.Label218.TabIndex = 25
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(8, 126)
+        Me.Label186.Location = New System.Drawing.Point(366, 138)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 23
+        Me.Label186.TabIndex = 26
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(134, 126)
+        Me.Label185.Location = New System.Drawing.Point(492, 138)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 24
+        Me.Label185.TabIndex = 27
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(260, 126)
+        Me.Label191.Location = New System.Drawing.Point(618, 138)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 25
+        Me.Label191.TabIndex = 28
         Me.Label191.Text = "Label191"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(386, 126)
+        Me.ComboBox19.Location = New System.Drawing.Point(744, 138)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 26
+        Me.ComboBox19.TabIndex = 29
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(542, 126)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 170)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 27
+        Me.TextBox1.TabIndex = 30
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(698, 126)
+        Me.Label27.Location = New System.Drawing.Point(164, 170)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 28
+        Me.Label27.TabIndex = 31
         Me.Label27.Text = "Label27"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(824, 126)
+        Me.Label26.Location = New System.Drawing.Point(290, 170)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 29
+        Me.Label26.TabIndex = 32
         Me.Label26.Text = "Label26"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(8, 153)
+        Me.Label25.Location = New System.Drawing.Point(416, 170)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 30
+        Me.Label25.TabIndex = 33
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(134, 153)
+        Me.Label24.Location = New System.Drawing.Point(542, 170)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 31
+        Me.Label24.TabIndex = 34
         Me.Label24.Text = "Label24"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(260, 153)
+        Me.Label23.Location = New System.Drawing.Point(668, 170)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 32
+        Me.Label23.TabIndex = 35
         Me.Label23.Text = "Label23"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(386, 153)
+        Me.Label20.Location = New System.Drawing.Point(794, 170)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 33
+        Me.Label20.TabIndex = 36
         Me.Label20.Text = "Label20"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(512, 153)
+        Me.Label21.Location = New System.Drawing.Point(8, 196)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 34
+        Me.Label21.TabIndex = 37
         Me.Label21.Text = "Label21"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(638, 153)
+        Me.Label17.Location = New System.Drawing.Point(134, 196)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 35
+        Me.Label17.TabIndex = 38
         Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(764, 153)
+        Me.Label18.Location = New System.Drawing.Point(260, 196)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 36
+        Me.Label18.TabIndex = 39
         Me.Label18.Text = ""
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 179)
+        Me.Label19.Location = New System.Drawing.Point(386, 196)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 37
+        Me.Label19.TabIndex = 40
         Me.Label19.Text = "Label19"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(134, 179)
+        Me.TextBox3.Location = New System.Drawing.Point(512, 196)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 38
+        Me.TextBox3.TabIndex = 41
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(290, 179)
+        Me.TextBox2.Location = New System.Drawing.Point(668, 196)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 39
+        Me.TextBox2.TabIndex = 42
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(446, 179)
+        Me.Label16.Location = New System.Drawing.Point(824, 196)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 40
+        Me.Label16.TabIndex = 43
         Me.Label16.Text = "Label16"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(572, 179)
+        Me.Label15.Location = New System.Drawing.Point(8, 222)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 41
+        Me.Label15.TabIndex = 44
         Me.Label15.Text = "Label15"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(698, 179)
+        Me.Label14.Location = New System.Drawing.Point(134, 222)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 42
+        Me.Label14.TabIndex = 45
         Me.Label14.Text = "Label14"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(824, 179)
+        Me.Label13.Location = New System.Drawing.Point(260, 222)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 43
+        Me.Label13.TabIndex = 46
         Me.Label13.Text = "Label13"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 205)
+        Me.Label12.Location = New System.Drawing.Point(386, 222)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 44
+        Me.Label12.TabIndex = 47
         Me.Label12.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 205)
+        Me.Label11.Location = New System.Drawing.Point(512, 222)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 45
+        Me.Label11.TabIndex = 48
         Me.Label11.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(260, 205)
+        Me.Label10.Location = New System.Drawing.Point(638, 222)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 46
+        Me.Label10.TabIndex = 49
         Me.Label10.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(386, 205)
+        Me.Label9.Location = New System.Drawing.Point(764, 222)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 47
+        Me.Label9.TabIndex = 50
         Me.Label9.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(512, 205)
+        Me.Label8.Location = New System.Drawing.Point(8, 248)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 48
+        Me.Label8.TabIndex = 51
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(638, 205)
+        Me.Label7.Location = New System.Drawing.Point(134, 248)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 49
+        Me.Label7.TabIndex = 52
         Me.Label7.Text = ""
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(764, 205)
+        Me.Label6.Location = New System.Drawing.Point(260, 248)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 50
+        Me.Label6.TabIndex = 53
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(8, 231)
+        Me.Label5.Location = New System.Drawing.Point(386, 248)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 51
+        Me.Label5.TabIndex = 54
         Me.Label5.Text = "Label5"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(134, 231)
+        Me.Label4.Location = New System.Drawing.Point(512, 248)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 52
+        Me.Label4.TabIndex = 55
         Me.Label4.Text = "Label4"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(260, 231)
+        Me.Label3.Location = New System.Drawing.Point(638, 248)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 53
+        Me.Label3.TabIndex = 56
         Me.Label3.Text = "Label3"
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 257)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 274)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 54
+        Me.DataGrid1.TabIndex = 57
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(134, 199)
+        Me.ListBox2.Location = New System.Drawing.Point(512, 216)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 55
+        Me.ListBox2.TabIndex = 58
         Me.ListBox2.Visible = False
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label30)
-        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(272, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox1.TabIndex = 56
+        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.TabIndex = 59
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.TabIndex = 0
+        Me.Label28.Text = ""
+        '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 20)
+        Me.Label30.Location = New System.Drawing.Point(774, 274)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 0
+        Me.Label30.TabIndex = 60
         Me.Label30.Text = "Label30"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(134, 20)
+        Me.Label29.Location = New System.Drawing.Point(8, 480)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 1
+        Me.Label29.TabIndex = 61
         Me.Label29.Text = "Label29"
-        '
-        'Label28
-        '
-        Me.Label28.Location = New System.Drawing.Point(8, 46)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 2
-        Me.Label28.Text = ""
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Label36)
         Me.GroupBox2.Controls.Add(Me.TextBox4)
         Me.GroupBox2.Controls.Add(Me.TextBox6)
-        Me.GroupBox2.Location = New System.Drawing.Point(540, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(478, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, 74)
-        Me.GroupBox2.TabIndex = 57
+        Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
+        Me.GroupBox2.TabIndex = 62
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(8, 20)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 0
-        Me.Label36.Text = "Label36"
-        '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 20)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 1
+        Me.TextBox4.TabIndex = 0
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 46)
+        Me.TextBox6.Location = New System.Drawing.Point(164, 20)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 2
+        Me.TextBox6.TabIndex = 1
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(260, 483)
+        Me.ListBox3.Location = New System.Drawing.Point(668, 500)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox3.TabIndex = 58
+        Me.ListBox3.TabIndex = 63
         Me.ListBox3.Visible = False
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(774, 257)
+        Me.ComboBox1.Location = New System.Drawing.Point(134, 480)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 59
+        Me.ComboBox1.TabIndex = 64
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(290, 480)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(120, 20)
+        Me.Label36.TabIndex = 65
+        Me.Label36.Text = "Label36"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(8, 463)
+        Me.Label35.Location = New System.Drawing.Point(416, 480)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 60
+        Me.Label35.TabIndex = 66
         Me.Label35.Text = "Label35"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(134, 463)
+        Me.Label31.Location = New System.Drawing.Point(542, 480)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 61
+        Me.Label31.TabIndex = 67
         Me.Label31.Text = "Label31"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(260, 463)
+        Me.TextBox5.Location = New System.Drawing.Point(668, 480)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 62
+        Me.TextBox5.TabIndex = 68
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(416, 463)
+        Me.Label32.Location = New System.Drawing.Point(824, 480)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 63
+        Me.Label32.TabIndex = 69
         Me.Label32.Text = "Label32"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(542, 463)
+        Me.Label37.Location = New System.Drawing.Point(8, 507)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 64
+        Me.Label37.TabIndex = 70
         Me.Label37.Text = "Label37"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(668, 463)
+        Me.Label38.Location = New System.Drawing.Point(134, 507)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 65
+        Me.Label38.TabIndex = 71
         Me.Label38.Text = "Label38"
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label43)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.GroupBox3.Controls.Add(Me.Label41)
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
-        Me.GroupBox3.TabIndex = 66
+        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.TabIndex = 72
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(8, 20)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 0
-        Me.Label43.Text = "Label43"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 20)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(8, 46)
+        Me.Label41.Location = New System.Drawing.Point(164, 20)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 2
+        Me.Label41.TabIndex = 1
         Me.Label41.Text = "Label41"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(134, 46)
+        Me.ListBox1.Location = New System.Drawing.Point(8, 46)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 3
+        Me.ListBox1.TabIndex = 2
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(260, 507)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 73
+        Me.Label43.Text = "Label43"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(794, 463)
+        Me.Label42.Location = New System.Drawing.Point(386, 507)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 67
+        Me.Label42.TabIndex = 74
         Me.Label42.Text = "Label42"
         '
         'MainMenu1
@@ -919,576 +912,570 @@ Partial Class Form14
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(8, 489)
+        Me.Label40.Location = New System.Drawing.Point(512, 507)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 68
+        Me.Label40.TabIndex = 75
         Me.Label40.Text = "Label40"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(134, 489)
+        Me.Label44.Location = New System.Drawing.Point(638, 507)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 69
+        Me.Label44.TabIndex = 76
         Me.Label44.Text = "Label44"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(260, 489)
+        Me.Label1.Location = New System.Drawing.Point(764, 507)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 70
+        Me.Label1.TabIndex = 77
         Me.Label1.Text = "Label1"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(386, 489)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 533)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 71
+        Me.DateTimePicker2.TabIndex = 78
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(542, 489)
+        Me.Label2.Location = New System.Drawing.Point(164, 533)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 72
+        Me.Label2.TabIndex = 79
         Me.Label2.Text = "Label2"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(668, 489)
+        Me.Label22.Location = New System.Drawing.Point(290, 533)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 73
+        Me.Label22.TabIndex = 80
         Me.Label22.Text = "Label22"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(794, 489)
+        Me.Label33.Location = New System.Drawing.Point(416, 533)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 74
+        Me.Label33.TabIndex = 81
         Me.Label33.Text = "Label33"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(8, 515)
+        Me.Label34.Location = New System.Drawing.Point(542, 533)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 75
+        Me.Label34.TabIndex = 82
         Me.Label34.Text = "Label34"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label45)
-        Me.GroupBox4.Location = New System.Drawing.Point(134, 515)
+        Me.GroupBox4.Location = New System.Drawing.Point(668, 533)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox4.TabIndex = 76
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 83
         Me.GroupBox4.Text = "GroupBox4"
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(8, 20)
+        Me.Label45.Location = New System.Drawing.Point(8, 599)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 0
+        Me.Label45.TabIndex = 84
         Me.Label45.Text = "Label45"
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(276, 515)
+        Me.Label46.Location = New System.Drawing.Point(134, 599)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 77
+        Me.Label46.TabIndex = 85
         Me.Label46.Text = "Label46"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(402, 515)
+        Me.Label47.Location = New System.Drawing.Point(260, 599)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 78
+        Me.Label47.TabIndex = 86
         Me.Label47.Text = "Label47"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label48)
         Me.GroupBox5.Controls.Add(Me.Label50)
         Me.GroupBox5.Controls.Add(Me.Button10)
-        Me.GroupBox5.Location = New System.Drawing.Point(356, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(306, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 80)
-        Me.GroupBox5.TabIndex = 79
+        Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox5.TabIndex = 87
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label48
-        '
-        Me.Label48.Location = New System.Drawing.Point(8, 20)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 0
-        Me.Label48.Text = "Label48"
-        '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(134, 20)
+        Me.Label50.Location = New System.Drawing.Point(8, 20)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 1
+        Me.Label50.TabIndex = 0
         Me.Label50.Text = ""
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(8, 46)
+        Me.Button10.Location = New System.Drawing.Point(134, 20)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
-        Me.Button10.TabIndex = 2
+        Me.Button10.TabIndex = 1
         Me.Button10.Text = "Button10"
+        '
+        'Label48
+        '
+        Me.Label48.Location = New System.Drawing.Point(386, 599)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(120, 20)
+        Me.Label48.TabIndex = 88
+        Me.Label48.Text = "Label48"
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(528, 515)
+        Me.Label49.Location = New System.Drawing.Point(512, 599)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 80
+        Me.Label49.TabIndex = 89
         Me.Label49.Text = "Label49"
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label39)
-        Me.GroupBox6.Controls.Add(Me.Label51)
-        Me.GroupBox6.Location = New System.Drawing.Point(624, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(554, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox6.TabIndex = 81
+        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.TabIndex = 90
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(8, 20)
+        Me.Label39.Location = New System.Drawing.Point(638, 599)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 0
+        Me.Label39.TabIndex = 91
         Me.Label39.Text = "Label39"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 20)
+        Me.Label51.Location = New System.Drawing.Point(764, 599)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 1
+        Me.Label51.TabIndex = 92
         Me.Label51.Text = "Label51"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(654, 515)
+        Me.Label52.Location = New System.Drawing.Point(8, 625)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 82
+        Me.Label52.TabIndex = 93
         Me.Label52.Text = "Label52"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(780, 515)
+        Me.Label53.Location = New System.Drawing.Point(134, 625)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 83
+        Me.Label53.TabIndex = 94
         Me.Label53.Text = "Label53"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label54)
-        Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox7.Location = New System.Drawing.Point(760, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox7.TabIndex = 84
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 95
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 20)
+        Me.Label54.Location = New System.Drawing.Point(260, 625)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 0
+        Me.Label54.TabIndex = 96
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(8, 569)
+        Me.Label55.Location = New System.Drawing.Point(386, 625)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 85
+        Me.Label55.TabIndex = 97
         Me.Label55.Text = "Label55"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(134, 569)
+        Me.Label56.Location = New System.Drawing.Point(512, 625)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 86
+        Me.Label56.TabIndex = 98
         Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(260, 569)
+        Me.Label57.Location = New System.Drawing.Point(638, 625)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 87
+        Me.Label57.TabIndex = 99
         Me.Label57.Text = "Label57"
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(386, 569)
+        Me.Label58.Location = New System.Drawing.Point(764, 625)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 88
+        Me.Label58.TabIndex = 100
         Me.Label58.Text = "Label58"
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(512, 569)
+        Me.ListBox4.Location = New System.Drawing.Point(8, 651)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 89
+        Me.ListBox4.TabIndex = 101
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(718, 569)
+        Me.ListBox5.Location = New System.Drawing.Point(214, 651)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 90
+        Me.ListBox5.TabIndex = 102
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(8, 670)
+        Me.ListBox6.Location = New System.Drawing.Point(420, 651)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 91
+        Me.ListBox6.TabIndex = 103
         '
         'GroupBox8
         '
-        Me.GroupBox8.Controls.Add(Me.Label60)
         Me.GroupBox8.Controls.Add(Me.Button3)
-        Me.GroupBox8.Location = New System.Drawing.Point(150, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(242, 54)
-        Me.GroupBox8.TabIndex = 92
+        Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox8.TabIndex = 104
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
-        'Label60
-        '
-        Me.Label60.Location = New System.Drawing.Point(8, 20)
-        Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 0
-        Me.Label60.Text = "Label60"
-        '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(134, 20)
+        Me.Button3.Location = New System.Drawing.Point(8, 20)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 1
+        Me.Button3.TabIndex = 0
         Me.Button3.Text = "Button3"
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(214, 670)
+        Me.Label59.Location = New System.Drawing.Point(626, 651)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 93
+        Me.Label59.TabIndex = 105
         Me.Label59.Text = "Label59"
+        '
+        'Label60
+        '
+        Me.Label60.Location = New System.Drawing.Point(752, 651)
+        Me.Label60.Name = "Label60"
+        Me.Label60.Size = New System.Drawing.Size(120, 20)
+        Me.Label60.TabIndex = 106
+        Me.Label60.Text = "Label60"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(340, 670)
+        Me.Label61.Location = New System.Drawing.Point(8, 752)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 94
+        Me.Label61.TabIndex = 107
         Me.Label61.Text = "Label61"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(466, 670)
+        Me.Label62.Location = New System.Drawing.Point(134, 752)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 95
+        Me.Label62.TabIndex = 108
         Me.Label62.Text = "Label62"
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(592, 670)
+        Me.ListBox7.Location = New System.Drawing.Point(260, 752)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 96
+        Me.ListBox7.TabIndex = 109
         '
         'ListBox8
         '
-        Me.ListBox8.Location = New System.Drawing.Point(8, 771)
+        Me.ListBox8.Location = New System.Drawing.Point(466, 752)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 97
+        Me.ListBox8.TabIndex = 110
         '
         'ListBox9
         '
-        Me.ListBox9.Location = New System.Drawing.Point(214, 771)
+        Me.ListBox9.Location = New System.Drawing.Point(672, 752)
         Me.ListBox9.Name = "ListBox9"
         Me.ListBox9.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox9.TabIndex = 98
+        Me.ListBox9.TabIndex = 111
         '
         'GroupBox10
         '
-        Me.GroupBox10.Location = New System.Drawing.Point(398, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(130, 8)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox10.TabIndex = 99
+        Me.GroupBox10.TabIndex = 112
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(420, 771)
+        Me.Label72.Location = New System.Drawing.Point(8, 853)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 100
+        Me.Label72.TabIndex = 113
         Me.Label72.Text = "Label72"
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(546, 771)
+        Me.Label68.Location = New System.Drawing.Point(134, 853)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 101
+        Me.Label68.TabIndex = 114
         Me.Label68.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(672, 771)
+        Me.Label69.Location = New System.Drawing.Point(260, 853)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 102
+        Me.Label69.TabIndex = 115
         Me.Label69.Text = ""
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(798, 771)
+        Me.Label70.Location = New System.Drawing.Point(386, 853)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 103
+        Me.Label70.TabIndex = 116
         Me.Label70.Text = ""
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(8, 872)
+        Me.Label71.Location = New System.Drawing.Point(512, 853)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 104
+        Me.Label71.TabIndex = 117
         Me.Label71.Text = ""
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(134, 872)
+        Me.Label66.Location = New System.Drawing.Point(638, 853)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 105
+        Me.Label66.TabIndex = 118
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(260, 872)
+        Me.Label67.Location = New System.Drawing.Point(764, 853)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 106
+        Me.Label67.TabIndex = 119
         Me.Label67.Text = "Label67"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(386, 872)
+        Me.Label65.Location = New System.Drawing.Point(8, 879)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 107
+        Me.Label65.TabIndex = 120
         Me.Label65.Text = "Label65"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(512, 872)
+        Me.Label64.Location = New System.Drawing.Point(134, 879)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 108
+        Me.Label64.TabIndex = 121
         Me.Label64.Text = "Label64"
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(638, 872)
+        Me.Label63.Location = New System.Drawing.Point(260, 879)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 109
+        Me.Label63.TabIndex = 122
         Me.Label63.Text = "Label63"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(764, 872)
+        Me.Label73.Location = New System.Drawing.Point(386, 879)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 110
+        Me.Label73.TabIndex = 123
         Me.Label73.Text = ""
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(8, 898)
+        Me.Label74.Location = New System.Drawing.Point(512, 879)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 111
+        Me.Label74.TabIndex = 124
         Me.Label74.Text = "Label74"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(134, 898)
+        Me.Button1.Location = New System.Drawing.Point(638, 879)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 112
+        Me.Button1.TabIndex = 125
         Me.Button1.Text = "Button1"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(240, 898)
+        Me.Button2.Location = New System.Drawing.Point(744, 879)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 113
+        Me.Button2.TabIndex = 126
         Me.Button2.Text = "Button2"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(346, 898)
+        Me.Button4.Location = New System.Drawing.Point(850, 879)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 114
+        Me.Button4.TabIndex = 127
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(452, 898)
+        Me.Button5.Location = New System.Drawing.Point(8, 911)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 115
+        Me.Button5.TabIndex = 128
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(558, 898)
+        Me.Button6.Location = New System.Drawing.Point(114, 911)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 116
+        Me.Button6.TabIndex = 129
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(664, 898)
+        Me.Button7.Location = New System.Drawing.Point(220, 911)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 117
+        Me.Button7.TabIndex = 130
         Me.Button7.Text = "Button7"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(770, 898)
+        Me.Button8.Location = New System.Drawing.Point(326, 911)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 118
+        Me.Button8.TabIndex = 131
         Me.Button8.Text = "Button8"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(876, 898)
+        Me.Button9.Location = New System.Drawing.Point(432, 911)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 119
+        Me.Button9.TabIndex = 132
         Me.Button9.Text = "Button9"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(8, 930)
+        Me.Button11.Location = New System.Drawing.Point(538, 911)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 120
+        Me.Button11.TabIndex = 133
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(114, 930)
+        Me.Button12.Location = New System.Drawing.Point(644, 911)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 121
+        Me.Button12.TabIndex = 134
         Me.Button12.Text = "Button12"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(220, 930)
+        Me.Button13.Location = New System.Drawing.Point(750, 911)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 122
+        Me.Button13.TabIndex = 135
         Me.Button13.Text = "Button13"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(326, 930)
+        Me.Button14.Location = New System.Drawing.Point(856, 911)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 123
+        Me.Button14.TabIndex = 136
         Me.Button14.Text = "Button14"
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(432, 930)
+        Me.Button15.Location = New System.Drawing.Point(8, 943)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
-        Me.Button15.TabIndex = 124
+        Me.Button15.TabIndex = 137
         Me.Button15.Text = "Button15"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(538, 930)
+        Me.Button16.Location = New System.Drawing.Point(114, 943)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 125
+        Me.Button16.TabIndex = 138
         Me.Button16.Text = "Button16"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(644, 930)
+        Me.Button17.Location = New System.Drawing.Point(220, 943)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 126
+        Me.Button17.TabIndex = 139
         Me.Button17.Text = "Button17"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(750, 930)
+        Me.Button18.Location = New System.Drawing.Point(326, 943)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 127
+        Me.Button18.TabIndex = 140
         Me.Button18.Text = "Button18"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(8, 962)
+        Me.ProgressBar1.Location = New System.Drawing.Point(432, 943)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 128
+        Me.ProgressBar1.TabIndex = 141
         '
         'GroupBox9
         '
-        Me.GroupBox9.Location = New System.Drawing.Point(604, 8)
+        Me.GroupBox9.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox9.TabIndex = 129
+        Me.GroupBox9.TabIndex = 142
         Me.GroupBox9.Text = "GroupBox9"
         Me.GroupBox9.Visible = False
         '
@@ -1523,9 +1510,12 @@ Partial Class Form14
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.GroupBox12)
+        Me.Controls.Add(Me.Label84)
+        Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
         Me.Controls.Add(Me.Label86)
         Me.Controls.Add(Me.Button21)
@@ -1567,13 +1557,17 @@ Partial Class Form14
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.DataGrid1)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.TextBox5)
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label38)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label44)
@@ -1584,11 +1578,16 @@ Partial Class Form14
         Me.Controls.Add(Me.Label33)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.Label47)
+        Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label49)
+        Me.Controls.Add(Me.Label39)
+        Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
+        Me.Controls.Add(Me.Label54)
         Me.Controls.Add(Me.Label55)
         Me.Controls.Add(Me.Label56)
         Me.Controls.Add(Me.Label57)
@@ -1597,6 +1596,7 @@ Partial Class Form14
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.Label59)
+        Me.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox7)

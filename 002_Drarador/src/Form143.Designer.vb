@@ -171,6 +171,7 @@ Partial Class Form143
         Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.CheckBox5 = New System.Windows.Forms.CheckBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
@@ -317,7 +318,6 @@ Partial Class Form143
         Me.Label39 = New System.Windows.Forms.Label()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.ComboBox5 = New System.Windows.Forms.ComboBox()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
@@ -1031,12 +1031,20 @@ Partial Class Form143
         Me.CheckBox1.TabIndex = 61
         Me.CheckBox1.Text = "CheckBox1"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(736, 360)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 62
+        Me.Button1.Text = "Button1"
+        '
         'CheckBox5
         '
-        Me.CheckBox5.Location = New System.Drawing.Point(736, 360)
+        Me.CheckBox5.Location = New System.Drawing.Point(842, 360)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox5.TabIndex = 62
+        Me.CheckBox5.TabIndex = 63
         Me.CheckBox5.Text = "CheckBox5"
         '
         'Label10
@@ -1044,7 +1052,7 @@ Partial Class Form143
         Me.Label10.Location = New System.Drawing.Point(8, 516)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 63
+        Me.Label10.TabIndex = 64
         Me.Label10.Text = "Label10"
         '
         'Label74
@@ -1052,7 +1060,7 @@ Partial Class Form143
         Me.Label74.Location = New System.Drawing.Point(134, 516)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 64
+        Me.Label74.TabIndex = 65
         Me.Label74.Text = "Label74"
         '
         'Label24
@@ -1060,7 +1068,7 @@ Partial Class Form143
         Me.Label24.Location = New System.Drawing.Point(260, 516)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 65
+        Me.Label24.TabIndex = 66
         Me.Label24.Text = "Label24"
         '
         'TextBox10
@@ -1068,14 +1076,14 @@ Partial Class Form143
         Me.TextBox10.Location = New System.Drawing.Point(386, 516)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 66
+        Me.TextBox10.TabIndex = 67
         '
         'CheckBox2
         '
         Me.CheckBox2.Location = New System.Drawing.Point(542, 516)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 67
+        Me.CheckBox2.TabIndex = 68
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Label35
@@ -1083,7 +1091,7 @@ Partial Class Form143
         Me.Label35.Location = New System.Drawing.Point(688, 516)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 68
+        Me.Label35.TabIndex = 69
         Me.Label35.Text = "Label35"
         '
         'Label101
@@ -1091,7 +1099,7 @@ Partial Class Form143
         Me.Label101.Location = New System.Drawing.Point(814, 516)
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
-        Me.Label101.TabIndex = 69
+        Me.Label101.TabIndex = 70
         Me.Label101.Text = "Label101"
         '
         'Label97
@@ -1099,7 +1107,7 @@ Partial Class Form143
         Me.Label97.Location = New System.Drawing.Point(8, 542)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
-        Me.Label97.TabIndex = 70
+        Me.Label97.TabIndex = 71
         Me.Label97.Text = "Label97"
         '
         'Label103
@@ -1107,7 +1115,7 @@ Partial Class Form143
         Me.Label103.Location = New System.Drawing.Point(134, 542)
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
-        Me.Label103.TabIndex = 71
+        Me.Label103.TabIndex = 72
         Me.Label103.Text = "Label103"
         '
         'Button3
@@ -1115,7 +1123,7 @@ Partial Class Form143
         Me.Button3.Location = New System.Drawing.Point(260, 542)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 72
+        Me.Button3.TabIndex = 73
         Me.Button3.Text = "Button3"
         '
         'ListBox3
@@ -1123,14 +1131,14 @@ Partial Class Form143
         Me.ListBox3.Location = New System.Drawing.Point(366, 542)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 73
+        Me.ListBox3.TabIndex = 74
         '
         'Label11
         '
         Me.Label11.Location = New System.Drawing.Point(572, 542)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 74
+        Me.Label11.TabIndex = 75
         Me.Label11.Text = "Label11"
         '
         'ProgressBar1
@@ -1138,7 +1146,7 @@ Partial Class Form143
         Me.ProgressBar1.Location = New System.Drawing.Point(698, 542)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 75
+        Me.ProgressBar1.TabIndex = 76
         '
         'ContextMenuStrip1
         '
@@ -1271,7 +1279,7 @@ Partial Class Form143
         Me.Label12.Location = New System.Drawing.Point(854, 542)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 76
+        Me.Label12.TabIndex = 77
         Me.Label12.Text = ""
         '
         'ComboBox6
@@ -1280,14 +1288,14 @@ Partial Class Form143
         Me.ComboBox6.Location = New System.Drawing.Point(8, 643)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 77
+        Me.ComboBox6.TabIndex = 78
         '
         'Label13
         '
         Me.Label13.Location = New System.Drawing.Point(164, 643)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 78
+        Me.Label13.TabIndex = 79
         Me.Label13.Text = "Label13"
         '
         'Label14
@@ -1295,7 +1303,7 @@ Partial Class Form143
         Me.Label14.Location = New System.Drawing.Point(290, 643)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 79
+        Me.Label14.TabIndex = 80
         Me.Label14.Text = "Label14"
         '
         'Label15
@@ -1303,7 +1311,7 @@ Partial Class Form143
         Me.Label15.Location = New System.Drawing.Point(416, 643)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 80
+        Me.Label15.TabIndex = 81
         Me.Label15.Text = ""
         '
         'Label16
@@ -1311,7 +1319,7 @@ Partial Class Form143
         Me.Label16.Location = New System.Drawing.Point(542, 643)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 81
+        Me.Label16.TabIndex = 82
         Me.Label16.Text = "Label16"
         '
         'Label17
@@ -1319,7 +1327,7 @@ Partial Class Form143
         Me.Label17.Location = New System.Drawing.Point(668, 643)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 82
+        Me.Label17.TabIndex = 83
         Me.Label17.Text = "Label17"
         '
         'Panel1
@@ -1327,7 +1335,7 @@ Partial Class Form143
         Me.Panel1.Location = New System.Drawing.Point(8, 670)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 83
+        Me.Panel1.TabIndex = 84
         '
         'DataGridView1
         '
@@ -1337,7 +1345,7 @@ Partial Class Form143
         Me.DataGridView1.Location = New System.Drawing.Point(214, 670)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 84
+        Me.DataGridView1.TabIndex = 85
         '
         'DataGridViewTextBoxColumn13
         '
@@ -1564,7 +1572,7 @@ Partial Class Form143
         Me.Label18.Location = New System.Drawing.Point(8, 876)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 85
+        Me.Label18.TabIndex = 86
         Me.Label18.Text = "Label18"
         '
         'TextBox3
@@ -1572,21 +1580,21 @@ Partial Class Form143
         Me.TextBox3.Location = New System.Drawing.Point(134, 876)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 86
+        Me.TextBox3.TabIndex = 87
         '
         'TextBox5
         '
         Me.TextBox5.Location = New System.Drawing.Point(290, 876)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 87
+        Me.TextBox5.TabIndex = 88
         '
         'Label21
         '
         Me.Label21.Location = New System.Drawing.Point(446, 876)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 88
+        Me.Label21.TabIndex = 89
         Me.Label21.Text = "Label21"
         '
         'DateTimePicker2
@@ -1594,14 +1602,14 @@ Partial Class Form143
         Me.DateTimePicker2.Location = New System.Drawing.Point(572, 876)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 89
+        Me.DateTimePicker2.TabIndex = 90
         '
         'Button4
         '
         Me.Button4.Location = New System.Drawing.Point(728, 876)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 90
+        Me.Button4.TabIndex = 91
         Me.Button4.Text = "Button4"
         '
         'Label25
@@ -1609,7 +1617,7 @@ Partial Class Form143
         Me.Label25.Location = New System.Drawing.Point(834, 876)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 91
+        Me.Label25.TabIndex = 92
         Me.Label25.Text = ""
         '
         'Label32
@@ -1617,7 +1625,7 @@ Partial Class Form143
         Me.Label32.Location = New System.Drawing.Point(8, 908)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 92
+        Me.Label32.TabIndex = 93
         Me.Label32.Text = "Label32"
         '
         'Label33
@@ -1625,7 +1633,7 @@ Partial Class Form143
         Me.Label33.Location = New System.Drawing.Point(134, 908)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 93
+        Me.Label33.TabIndex = 94
         Me.Label33.Text = ""
         '
         'Label34
@@ -1633,7 +1641,7 @@ Partial Class Form143
         Me.Label34.Location = New System.Drawing.Point(260, 908)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 94
+        Me.Label34.TabIndex = 95
         Me.Label34.Text = ""
         '
         'Button5
@@ -1641,7 +1649,7 @@ Partial Class Form143
         Me.Button5.Location = New System.Drawing.Point(386, 908)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 95
+        Me.Button5.TabIndex = 96
         Me.Button5.Text = "Button5"
         '
         'GroupBox22
@@ -1650,7 +1658,7 @@ Partial Class Form143
         Me.GroupBox22.Location = New System.Drawing.Point(336, 83)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox22.TabIndex = 96
+        Me.GroupBox22.TabIndex = 97
         Me.GroupBox22.Text = "GroupBox22"
         Me.GroupBox22.Visible = False
         '
@@ -1670,7 +1678,7 @@ Partial Class Form143
         Me.ListView2.Location = New System.Drawing.Point(458, 83)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 97
+        Me.ListView2.TabIndex = 98
         Me.ListView2.Visible = False
         '
         'ColumnHeader9
@@ -1698,7 +1706,7 @@ Partial Class Form143
         Me.Button8.Location = New System.Drawing.Point(492, 908)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 98
+        Me.Button8.TabIndex = 99
         Me.Button8.Text = "Button8"
         '
         'ListView3
@@ -1709,7 +1717,7 @@ Partial Class Form143
         Me.ListView3.Location = New System.Drawing.Point(8, 83)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
-        Me.ListView3.TabIndex = 99
+        Me.ListView3.TabIndex = 100
         Me.ListView3.Visible = False
         '
         'ColumnHeader13
@@ -1772,14 +1780,14 @@ Partial Class Form143
         Me.ComboBox10.Location = New System.Drawing.Point(598, 908)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox10.TabIndex = 100
+        Me.ComboBox10.TabIndex = 101
         '
         'Label37
         '
         Me.Label37.Location = New System.Drawing.Point(754, 908)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 101
+        Me.Label37.TabIndex = 102
         Me.Label37.Text = "Label37"
         '
         'Label36
@@ -1787,7 +1795,7 @@ Partial Class Form143
         Me.Label36.Location = New System.Drawing.Point(8, 940)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 102
+        Me.Label36.TabIndex = 103
         Me.Label36.Text = "Label36"
         '
         'Label38
@@ -1795,7 +1803,7 @@ Partial Class Form143
         Me.Label38.Location = New System.Drawing.Point(134, 940)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 103
+        Me.Label38.TabIndex = 104
         Me.Label38.Text = "Label38"
         '
         'MenuStrip1
@@ -1804,7 +1812,7 @@ Partial Class Form143
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 104
+        Me.MenuStrip1.TabIndex = 105
         '
         'ToolStripMenuItem14
         '
@@ -1857,7 +1865,7 @@ Partial Class Form143
         Me.Panel2.Location = New System.Drawing.Point(464, 83)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(288, 90)
-        Me.Panel2.TabIndex = 105
+        Me.Panel2.TabIndex = 106
         Me.Panel2.Visible = False
         '
         'TextBox16
@@ -1912,18 +1920,17 @@ Partial Class Form143
         Me.Label39.Location = New System.Drawing.Point(260, 940)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 106
+        Me.Label39.TabIndex = 107
         Me.Label39.Text = "Label39"
         '
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Controls.Add(Me.ComboBox5)
-        Me.Panel3.Location = New System.Drawing.Point(758, 83)
+        Me.Panel3.Location = New System.Drawing.Point(8, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(218, 65)
-        Me.Panel3.TabIndex = 107
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
+        Me.Panel3.TabIndex = 108
         Me.Panel3.Visible = False
         '
         'Button2
@@ -1934,27 +1941,19 @@ Partial Class Form143
         Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(112, 6)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
-        '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(6, 38)
+        Me.ComboBox5.Location = New System.Drawing.Point(112, 6)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 2
+        Me.ComboBox5.TabIndex = 1
         '
         'Label40
         '
         Me.Label40.Location = New System.Drawing.Point(386, 940)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 108
+        Me.Label40.TabIndex = 109
         Me.Label40.Text = "Label40"
         '
         'ComboBox1
@@ -1963,14 +1962,14 @@ Partial Class Form143
         Me.ComboBox1.Location = New System.Drawing.Point(512, 940)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 109
+        Me.ComboBox1.TabIndex = 110
         '
         'ListBox2
         '
         Me.ListBox2.Location = New System.Drawing.Point(638, 1013)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 110
+        Me.ListBox2.TabIndex = 111
         Me.ListBox2.Visible = False
         '
         'Label29
@@ -1978,7 +1977,7 @@ Partial Class Form143
         Me.Label29.Location = New System.Drawing.Point(668, 940)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 111
+        Me.Label29.TabIndex = 112
         Me.Label29.Text = ""
         '
         'Label28
@@ -1986,7 +1985,7 @@ Partial Class Form143
         Me.Label28.Location = New System.Drawing.Point(794, 940)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 112
+        Me.Label28.TabIndex = 113
         Me.Label28.Text = "Label28"
         '
         'TextBox7
@@ -1994,14 +1993,14 @@ Partial Class Form143
         Me.TextBox7.Location = New System.Drawing.Point(8, 967)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 113
+        Me.TextBox7.TabIndex = 114
         '
         'Label27
         '
         Me.Label27.Location = New System.Drawing.Point(164, 967)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 114
+        Me.Label27.TabIndex = 115
         Me.Label27.Text = "Label27"
         '
         'TextBox6
@@ -2009,14 +2008,14 @@ Partial Class Form143
         Me.TextBox6.Location = New System.Drawing.Point(290, 967)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 115
+        Me.TextBox6.TabIndex = 116
         '
         'Label26
         '
         Me.Label26.Location = New System.Drawing.Point(446, 967)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 116
+        Me.Label26.TabIndex = 117
         Me.Label26.Text = "Label26"
         '
         'Label23
@@ -2024,7 +2023,7 @@ Partial Class Form143
         Me.Label23.Location = New System.Drawing.Point(572, 967)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 117
+        Me.Label23.TabIndex = 118
         Me.Label23.Text = ""
         '
         'Label22
@@ -2032,7 +2031,7 @@ Partial Class Form143
         Me.Label22.Location = New System.Drawing.Point(698, 967)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 118
+        Me.Label22.TabIndex = 119
         Me.Label22.Text = ""
         '
         'Label20
@@ -2040,7 +2039,7 @@ Partial Class Form143
         Me.Label20.Location = New System.Drawing.Point(824, 967)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 119
+        Me.Label20.TabIndex = 120
         Me.Label20.Text = "Label20"
         '
         'Label19
@@ -2048,7 +2047,7 @@ Partial Class Form143
         Me.Label19.Location = New System.Drawing.Point(8, 993)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 120
+        Me.Label19.TabIndex = 121
         Me.Label19.Text = "Label19"
         '
         'Label8
@@ -2056,7 +2055,7 @@ Partial Class Form143
         Me.Label8.Location = New System.Drawing.Point(134, 993)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 121
+        Me.Label8.TabIndex = 122
         Me.Label8.Text = "Label8"
         '
         'Label7
@@ -2064,7 +2063,7 @@ Partial Class Form143
         Me.Label7.Location = New System.Drawing.Point(260, 993)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 122
+        Me.Label7.TabIndex = 123
         Me.Label7.Text = "Label7"
         '
         'Label6
@@ -2072,7 +2071,7 @@ Partial Class Form143
         Me.Label6.Location = New System.Drawing.Point(386, 993)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 123
+        Me.Label6.TabIndex = 124
         Me.Label6.Text = "Label6"
         '
         'Label5
@@ -2080,7 +2079,7 @@ Partial Class Form143
         Me.Label5.Location = New System.Drawing.Point(512, 993)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 124
+        Me.Label5.TabIndex = 125
         Me.Label5.Text = "Label5"
         '
         'TextBox2
@@ -2088,14 +2087,14 @@ Partial Class Form143
         Me.TextBox2.Location = New System.Drawing.Point(638, 993)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 125
+        Me.TextBox2.TabIndex = 126
         '
         'Label4
         '
         Me.Label4.Location = New System.Drawing.Point(794, 993)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 126
+        Me.Label4.TabIndex = 127
         Me.Label4.Text = "Label4"
         '
         'TextBox8
@@ -2103,14 +2102,14 @@ Partial Class Form143
         Me.TextBox8.Location = New System.Drawing.Point(8, 1019)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 127
+        Me.TextBox8.TabIndex = 128
         '
         'Label30
         '
         Me.Label30.Location = New System.Drawing.Point(164, 1019)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 128
+        Me.Label30.TabIndex = 129
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
@@ -2118,21 +2117,21 @@ Partial Class Form143
         Me.ComboBox2.Location = New System.Drawing.Point(290, 1019)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 129
+        Me.ComboBox2.TabIndex = 130
         '
         'ListBox4
         '
         Me.ListBox4.Location = New System.Drawing.Point(446, 1019)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 130
+        Me.ListBox4.TabIndex = 131
         '
         'Label2
         '
         Me.Label2.Location = New System.Drawing.Point(652, 1019)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 131
+        Me.Label2.TabIndex = 132
         Me.Label2.Text = ""
         '
         'Label45
@@ -2140,7 +2139,7 @@ Partial Class Form143
         Me.Label45.Location = New System.Drawing.Point(778, 1019)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 132
+        Me.Label45.TabIndex = 133
         Me.Label45.Text = "Label45"
         '
         'Label1
@@ -2148,7 +2147,7 @@ Partial Class Form143
         Me.Label1.Location = New System.Drawing.Point(8, 1120)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 133
+        Me.Label1.TabIndex = 134
         Me.Label1.Text = "Label1"
         '
         'Label48
@@ -2156,7 +2155,7 @@ Partial Class Form143
         Me.Label48.Location = New System.Drawing.Point(134, 1120)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 134
+        Me.Label48.TabIndex = 135
         Me.Label48.Text = ""
         '
         'Label49
@@ -2164,7 +2163,7 @@ Partial Class Form143
         Me.Label49.Location = New System.Drawing.Point(260, 1120)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 135
+        Me.Label49.TabIndex = 136
         Me.Label49.Text = "Label49"
         '
         'DomainUpDown1
@@ -2173,14 +2172,14 @@ Partial Class Form143
         Me.DomainUpDown1.Location = New System.Drawing.Point(386, 1120)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 136
+        Me.DomainUpDown1.TabIndex = 137
         '
         'Label207
         '
         Me.Label207.Location = New System.Drawing.Point(512, 1120)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 137
+        Me.Label207.TabIndex = 138
         Me.Label207.Text = "Label207"
         '
         'ComboBox4
@@ -2188,14 +2187,14 @@ Partial Class Form143
         Me.ComboBox4.Location = New System.Drawing.Point(638, 1120)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 138
+        Me.ComboBox4.TabIndex = 139
         '
         'Label80
         '
         Me.Label80.Location = New System.Drawing.Point(794, 1120)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 139
+        Me.Label80.TabIndex = 140
         Me.Label80.Text = "Label80"
         '
         'ListBox13
@@ -2203,28 +2202,28 @@ Partial Class Form143
         Me.ListBox13.Location = New System.Drawing.Point(8, 1147)
         Me.ListBox13.Name = "ListBox13"
         Me.ListBox13.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox13.TabIndex = 140
+        Me.ListBox13.TabIndex = 141
         '
         'ComboBox9
         '
         Me.ComboBox9.Location = New System.Drawing.Point(214, 1147)
         Me.ComboBox9.Name = "ComboBox9"
         Me.ComboBox9.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox9.TabIndex = 141
+        Me.ComboBox9.TabIndex = 142
         '
         'ComboBox8
         '
         Me.ComboBox8.Location = New System.Drawing.Point(370, 1147)
         Me.ComboBox8.Name = "ComboBox8"
         Me.ComboBox8.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox8.TabIndex = 142
+        Me.ComboBox8.TabIndex = 143
         '
         'Label125
         '
         Me.Label125.Location = New System.Drawing.Point(526, 1147)
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
-        Me.Label125.TabIndex = 143
+        Me.Label125.TabIndex = 144
         Me.Label125.Text = "Label125"
         '
         'Label126
@@ -2232,7 +2231,7 @@ Partial Class Form143
         Me.Label126.Location = New System.Drawing.Point(652, 1147)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
-        Me.Label126.TabIndex = 144
+        Me.Label126.TabIndex = 145
         Me.Label126.Text = "Label126"
         '
         'ComboBox7
@@ -2240,14 +2239,14 @@ Partial Class Form143
         Me.ComboBox7.Location = New System.Drawing.Point(778, 1147)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox7.TabIndex = 145
+        Me.ComboBox7.TabIndex = 146
         '
         'RadioButton3
         '
         Me.RadioButton3.Location = New System.Drawing.Point(8, 1248)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 146
+        Me.RadioButton3.TabIndex = 147
         Me.RadioButton3.Text = "RadioButton3"
         '
         'RadioButton4
@@ -2255,7 +2254,7 @@ Partial Class Form143
         Me.RadioButton4.Location = New System.Drawing.Point(154, 1248)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 147
+        Me.RadioButton4.TabIndex = 148
         Me.RadioButton4.Text = "RadioButton4"
         '
         'TextBox18
@@ -2263,14 +2262,14 @@ Partial Class Form143
         Me.TextBox18.Location = New System.Drawing.Point(300, 1248)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 148
+        Me.TextBox18.TabIndex = 149
         '
         'Label120
         '
         Me.Label120.Location = New System.Drawing.Point(456, 1248)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
-        Me.Label120.TabIndex = 149
+        Me.Label120.TabIndex = 150
         Me.Label120.Text = "Label120"
         '
         'OpenFileDialog1
@@ -2361,6 +2360,7 @@ Partial Class Form143
         Me.Controls.Add(Me.Label175)
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.CheckBox5)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label74)

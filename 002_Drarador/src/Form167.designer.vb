@@ -166,6 +166,7 @@ Partial Class Form167
         Me.Label31 = New System.Windows.Forms.Label()
         Me.Label175 = New System.Windows.Forms.Label()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
         Me.Label24 = New System.Windows.Forms.Label()
@@ -299,7 +300,6 @@ Partial Class Form167
         Me.ToolStripMenuItem30 = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.TextBox15 = New System.Windows.Forms.TextBox()
         Me.Label43 = New System.Windows.Forms.Label()
         Me.Label25 = New System.Windows.Forms.Label()
@@ -1017,74 +1017,82 @@ Partial Class Form167
         Me.CheckBox1.TabIndex = 27
         Me.CheckBox1.Text = "CheckBox1"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(678, 429)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 28
+        Me.Button1.Text = "Button1"
+        '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(678, 429)
+        Me.Label10.Location = New System.Drawing.Point(784, 429)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 28
+        Me.Label10.TabIndex = 29
         Me.Label10.Text = "Label10"
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(804, 429)
+        Me.Label74.Location = New System.Drawing.Point(8, 461)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 29
+        Me.Label74.TabIndex = 30
         Me.Label74.Text = "Label74"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(8, 455)
+        Me.Label24.Location = New System.Drawing.Point(134, 461)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 30
+        Me.Label24.TabIndex = 31
         Me.Label24.Text = "Label24"
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(134, 455)
+        Me.ComboBox5.Location = New System.Drawing.Point(260, 461)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 31
+        Me.ComboBox5.TabIndex = 32
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(290, 455)
+        Me.CheckBox2.Location = New System.Drawing.Point(416, 461)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 32
+        Me.CheckBox2.TabIndex = 33
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(436, 455)
+        Me.Button3.Location = New System.Drawing.Point(562, 461)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 33
+        Me.Button3.TabIndex = 34
         Me.Button3.Text = "Button3"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(542, 455)
+        Me.ListBox3.Location = New System.Drawing.Point(668, 461)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 34
+        Me.ListBox3.TabIndex = 35
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(748, 455)
+        Me.Label11.Location = New System.Drawing.Point(8, 562)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 35
+        Me.Label11.TabIndex = 36
         Me.Label11.Text = "Label11"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(8, 556)
+        Me.ProgressBar1.Location = New System.Drawing.Point(134, 562)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 36
+        Me.ProgressBar1.TabIndex = 37
         '
         'ContextMenuStrip1
         '
@@ -1220,17 +1228,17 @@ Partial Class Form167
         'ComboBox6
         '
         Me.ComboBox6.Items.AddRange(New Object() {"سعرآخر بيع للزبون", "آخر بيع", "مستهلك", "مفرق", "تصدير", "موزع", "1/2جملة", "جملة", "السعر الوسطي", "آخر شراء", "1/2 جملة"})
-        Me.ComboBox6.Location = New System.Drawing.Point(164, 556)
+        Me.ComboBox6.Location = New System.Drawing.Point(290, 562)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 37
+        Me.ComboBox6.TabIndex = 38
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(320, 556)
+        Me.Label13.Location = New System.Drawing.Point(446, 562)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 38
+        Me.Label13.TabIndex = 39
         Me.Label13.Text = "Label13"
         '
         'DataGridView1
@@ -1238,10 +1246,10 @@ Partial Class Form167
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column15, Me.Column25, Me.Column12, Me.Column13, Me.Column21, Me.Column22, Me.Column23, Me.Column57, Me.Column3, Me.Column14, Me.Column4, Me.Column19, Me.Column7, Me.Column8, Me.Column9, Me.Column29, Me.Column43, Me.Column10, Me.Column44, Me.Column49, Me.Column55, Me.Column11, Me.Column18, Me.Column5, Me.Column6, Me.Column20, Me.Column24, Me.Column26, Me.Column27, Me.Column28, Me.Column60, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.CalendarColumn1, Me.Column16, Me.DataGridViewTextBoxColumn42, Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22, Me.DataGridViewTextBoxColumn43, Me.DataGridViewTextBoxColumn44, Me.DataGridViewTextBoxColumn45, Me.DataGridViewTextBoxColumn46, Me.DataGridViewTextBoxColumn47, Me.DataGridViewTextBoxColumn48})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 583)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 589)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 39
+        Me.DataGridView1.TabIndex = 40
         '
         'DataGridViewTextBoxColumn1
         '
@@ -1525,224 +1533,224 @@ Partial Class Form167
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(134, 835)
+        Me.ListBox2.Location = New System.Drawing.Point(134, 841)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 40
+        Me.ListBox2.TabIndex = 41
         Me.ListBox2.Visible = False
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(774, 583)
+        Me.TextBox7.Location = New System.Drawing.Point(774, 589)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 41
+        Me.TextBox7.TabIndex = 42
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 789)
+        Me.Label27.Location = New System.Drawing.Point(8, 795)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 42
+        Me.Label27.TabIndex = 43
         Me.Label27.Text = "Label27"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(134, 789)
+        Me.TextBox6.Location = New System.Drawing.Point(134, 795)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 43
+        Me.TextBox6.TabIndex = 44
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(290, 789)
+        Me.Label22.Location = New System.Drawing.Point(290, 795)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 44
+        Me.Label22.TabIndex = 45
         Me.Label22.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(416, 789)
+        Me.Label20.Location = New System.Drawing.Point(416, 795)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 45
+        Me.Label20.TabIndex = 46
         Me.Label20.Text = "Label20"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(542, 789)
+        Me.Label19.Location = New System.Drawing.Point(542, 795)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 46
+        Me.Label19.TabIndex = 47
         Me.Label19.Text = "Label19"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(668, 789)
+        Me.Label8.Location = New System.Drawing.Point(668, 795)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 47
+        Me.Label8.TabIndex = 48
         Me.Label8.Text = "Label8"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(794, 789)
+        Me.Label6.Location = New System.Drawing.Point(794, 795)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 48
+        Me.Label6.TabIndex = 49
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(8, 815)
+        Me.Label5.Location = New System.Drawing.Point(8, 821)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 49
+        Me.Label5.TabIndex = 50
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(134, 815)
+        Me.TextBox2.Location = New System.Drawing.Point(134, 821)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 50
+        Me.TextBox2.TabIndex = 51
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(290, 815)
+        Me.Label4.Location = New System.Drawing.Point(290, 821)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 51
+        Me.Label4.TabIndex = 52
         Me.Label4.Text = "Label4"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(416, 815)
+        Me.TextBox8.Location = New System.Drawing.Point(416, 821)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 52
+        Me.TextBox8.TabIndex = 53
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(572, 815)
+        Me.Label30.Location = New System.Drawing.Point(572, 821)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 53
+        Me.Label30.TabIndex = 54
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(698, 815)
+        Me.ComboBox2.Location = New System.Drawing.Point(698, 821)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 54
+        Me.ComboBox2.TabIndex = 55
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(8, 842)
+        Me.ListBox4.Location = New System.Drawing.Point(8, 848)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 55
+        Me.ListBox4.TabIndex = 56
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(214, 842)
+        Me.Label2.Location = New System.Drawing.Point(214, 848)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 56
+        Me.Label2.TabIndex = 57
         Me.Label2.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(340, 842)
+        Me.Label45.Location = New System.Drawing.Point(340, 848)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 57
+        Me.Label45.TabIndex = 58
         Me.Label45.Text = "Label45"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(466, 842)
+        Me.Label1.Location = New System.Drawing.Point(466, 848)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 58
+        Me.Label1.TabIndex = 59
         Me.Label1.Text = "Label1"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(592, 842)
+        Me.Label48.Location = New System.Drawing.Point(592, 848)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 59
+        Me.Label48.TabIndex = 60
         Me.Label48.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(718, 842)
+        Me.Label49.Location = New System.Drawing.Point(718, 848)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 60
+        Me.Label49.TabIndex = 61
         Me.Label49.Text = "Label49"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(844, 842)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(844, 848)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 61
+        Me.DomainUpDown1.TabIndex = 62
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(8, 943)
+        Me.Label207.Location = New System.Drawing.Point(8, 949)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 62
+        Me.Label207.TabIndex = 63
         Me.Label207.Text = "Label207"
         '
         'ListBox13
         '
-        Me.ListBox13.Location = New System.Drawing.Point(134, 943)
+        Me.ListBox13.Location = New System.Drawing.Point(134, 949)
         Me.ListBox13.Name = "ListBox13"
         Me.ListBox13.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox13.TabIndex = 63
+        Me.ListBox13.TabIndex = 64
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(340, 943)
+        Me.TextBox3.Location = New System.Drawing.Point(340, 949)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 64
+        Me.TextBox3.TabIndex = 65
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(496, 943)
+        Me.TextBox5.Location = New System.Drawing.Point(496, 949)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 65
+        Me.TextBox5.TabIndex = 66
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(652, 943)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(652, 949)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 66
+        Me.DateTimePicker2.TabIndex = 67
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(808, 943)
+        Me.Button4.Location = New System.Drawing.Point(808, 949)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 67
+        Me.Button4.TabIndex = 68
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(8, 1044)
+        Me.Button5.Location = New System.Drawing.Point(8, 1050)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 68
+        Me.Button5.TabIndex = 69
         Me.Button5.Text = "Button5"
         '
         'MenuStrip1
@@ -1751,7 +1759,7 @@ Partial Class Form167
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 69
+        Me.MenuStrip1.TabIndex = 70
         '
         'ToolStripMenuItem21
         '
@@ -1791,11 +1799,10 @@ Partial Class Form167
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(130, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(218, 38)
-        Me.Panel3.TabIndex = 70
+        Me.Panel3.Size = New System.Drawing.Size(112, 38)
+        Me.Panel3.TabIndex = 71
         Me.Panel3.Visible = False
         '
         'Button2
@@ -1806,51 +1813,43 @@ Partial Class Form167
         Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(112, 6)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
-        '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(114, 1044)
+        Me.TextBox15.Location = New System.Drawing.Point(114, 1050)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox15.TabIndex = 71
+        Me.TextBox15.TabIndex = 72
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(270, 1044)
+        Me.Label43.Location = New System.Drawing.Point(270, 1050)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 72
+        Me.Label43.TabIndex = 73
         Me.Label43.Text = "Label43"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(396, 1044)
+        Me.Label25.Location = New System.Drawing.Point(396, 1050)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 73
+        Me.Label25.TabIndex = 74
         Me.Label25.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(522, 1044)
+        Me.Label32.Location = New System.Drawing.Point(522, 1050)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 74
+        Me.Label32.TabIndex = 75
         Me.Label32.Text = "Label32"
         '
         'Panel4
         '
-        Me.Panel4.Location = New System.Drawing.Point(354, 83)
+        Me.Panel4.Location = New System.Drawing.Point(248, 83)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(200, 40)
-        Me.Panel4.TabIndex = 75
+        Me.Panel4.TabIndex = 76
         Me.Panel4.Visible = False
         '
         'ListView1
@@ -1858,10 +1857,10 @@ Partial Class Form167
         Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(8, 1076)
+        Me.ListView1.Location = New System.Drawing.Point(8, 1082)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.Size = New System.Drawing.Size(450, 150)
-        Me.ListView1.TabIndex = 76
+        Me.ListView1.TabIndex = 77
         '
         'ColumnHeader1
         '
@@ -1875,193 +1874,193 @@ Partial Class Form167
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(464, 1076)
+        Me.PictureBox2.Location = New System.Drawing.Point(464, 1082)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 77
+        Me.PictureBox2.TabIndex = 78
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(570, 1076)
+        Me.Label18.Location = New System.Drawing.Point(570, 1082)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 78
+        Me.Label18.TabIndex = 79
         Me.Label18.Text = "Label18"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(696, 1076)
+        Me.Label35.Location = New System.Drawing.Point(696, 1082)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 79
+        Me.Label35.TabIndex = 80
         Me.Label35.Text = "Label35"
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(822, 1076)
+        Me.TextBox41.Location = New System.Drawing.Point(822, 1082)
         Me.TextBox41.Name = "TextBox41"
         Me.TextBox41.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox41.TabIndex = 80
+        Me.TextBox41.TabIndex = 81
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(8, 1232)
+        Me.TextBox40.Location = New System.Drawing.Point(8, 1238)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 81
+        Me.TextBox40.TabIndex = 82
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(164, 1232)
+        Me.TextBox28.Location = New System.Drawing.Point(164, 1238)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox28.TabIndex = 82
+        Me.TextBox28.TabIndex = 83
         '
         'ComboBox21
         '
         Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات", "مبيعات ضريبية"})
-        Me.ComboBox21.Location = New System.Drawing.Point(320, 1232)
+        Me.ComboBox21.Location = New System.Drawing.Point(320, 1238)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox21.TabIndex = 83
+        Me.ComboBox21.TabIndex = 84
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(476, 1232)
+        Me.Label23.Location = New System.Drawing.Point(476, 1238)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 84
+        Me.Label23.TabIndex = 85
         Me.Label23.Text = "Label23"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(602, 1232)
+        Me.Label94.Location = New System.Drawing.Point(602, 1238)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 85
+        Me.Label94.TabIndex = 86
         Me.Label94.Text = "Label94"
         '
         'Label106
         '
-        Me.Label106.Location = New System.Drawing.Point(728, 1232)
+        Me.Label106.Location = New System.Drawing.Point(728, 1238)
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
-        Me.Label106.TabIndex = 86
+        Me.Label106.TabIndex = 87
         Me.Label106.Text = "Label106"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(854, 1232)
+        Me.Label26.Location = New System.Drawing.Point(854, 1238)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 87
+        Me.Label26.TabIndex = 88
         Me.Label26.Text = ""
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(8, 1259)
+        Me.Button16.Location = New System.Drawing.Point(8, 1265)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 88
+        Me.Button16.TabIndex = 89
         Me.Button16.Text = "Button16"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(114, 1259)
+        Me.ListBox1.Location = New System.Drawing.Point(114, 1265)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 89
+        Me.ListBox1.TabIndex = 90
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(320, 1259)
+        Me.RadioButton2.Location = New System.Drawing.Point(320, 1265)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton2.TabIndex = 90
+        Me.RadioButton2.TabIndex = 91
         Me.RadioButton2.Text = "RadioButton2"
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(466, 1259)
+        Me.RadioButton5.Location = New System.Drawing.Point(466, 1265)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton5.TabIndex = 91
+        Me.RadioButton5.TabIndex = 92
         Me.RadioButton5.Text = "RadioButton5"
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(612, 1259)
+        Me.RadioButton6.Location = New System.Drawing.Point(612, 1265)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton6.TabIndex = 92
+        Me.RadioButton6.TabIndex = 93
         Me.RadioButton6.Text = "RadioButton6"
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(758, 1259)
+        Me.TextBox42.Location = New System.Drawing.Point(758, 1265)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox42.TabIndex = 93
+        Me.TextBox42.TabIndex = 94
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(8, 1360)
+        Me.PictureBox7.Location = New System.Drawing.Point(8, 1366)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 94
+        Me.PictureBox7.TabIndex = 95
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(114, 1360)
+        Me.Button14.Location = New System.Drawing.Point(114, 1366)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 95
+        Me.Button14.TabIndex = 96
         Me.Button14.Text = "Button14"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(220, 1360)
+        Me.TextBox9.Location = New System.Drawing.Point(220, 1366)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 96
+        Me.TextBox9.TabIndex = 97
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(376, 1360)
+        Me.Label15.Location = New System.Drawing.Point(376, 1366)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 97
+        Me.Label15.TabIndex = 98
         Me.Label15.Text = "Label15"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(502, 1360)
+        Me.TextBox4.Location = New System.Drawing.Point(502, 1366)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 98
+        Me.TextBox4.TabIndex = 99
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(658, 1360)
+        Me.Label12.Location = New System.Drawing.Point(658, 1366)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 99
+        Me.Label12.TabIndex = 100
         Me.Label12.Text = "Label12"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(784, 1360)
+        Me.Label16.Location = New System.Drawing.Point(784, 1366)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 100
+        Me.Label16.TabIndex = 101
         Me.Label16.Text = "Label16"
         '
         'ButtonX2
         '
-        Me.ButtonX2.Location = New System.Drawing.Point(8, 1446)
+        Me.ButtonX2.Location = New System.Drawing.Point(8, 1452)
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX2.TabIndex = 101
+        Me.ButtonX2.TabIndex = 102
         Me.ButtonX2.Text = "ButtonX2"
         '
         'GalleryContainer1
@@ -2070,44 +2069,44 @@ Partial Class Form167
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(114, 1446)
+        Me.Label7.Location = New System.Drawing.Point(114, 1452)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 102
+        Me.Label7.TabIndex = 103
         Me.Label7.Text = "Label7"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(240, 1446)
+        Me.Label28.Location = New System.Drawing.Point(240, 1452)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 103
+        Me.Label28.TabIndex = 104
         Me.Label28.Text = "Label28"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(366, 1446)
+        Me.Label29.Location = New System.Drawing.Point(366, 1452)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 104
+        Me.Label29.TabIndex = 105
         Me.Label29.Text = "Label29"
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(492, 1446)
+        Me.PictureBox9.Location = New System.Drawing.Point(492, 1452)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 105
+        Me.PictureBox9.TabIndex = 106
         '
         'ListView2
         '
         Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader3, Me.ColumnHeader4})
         Me.ListView2.FullRowSelect = True
         Me.ListView2.HideSelection = False
-        Me.ListView2.Location = New System.Drawing.Point(8, 1532)
+        Me.ListView2.Location = New System.Drawing.Point(8, 1538)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 106
+        Me.ListView2.TabIndex = 107
         '
         'ColumnHeader3
         '
@@ -2121,55 +2120,55 @@ Partial Class Form167
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(464, 1532)
+        Me.ListBox7.Location = New System.Drawing.Point(464, 1538)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 107
+        Me.ListBox7.TabIndex = 108
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(670, 1532)
+        Me.ListBox6.Location = New System.Drawing.Point(670, 1538)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 108
+        Me.ListBox6.TabIndex = 109
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(8, 1688)
+        Me.ListBox5.Location = New System.Drawing.Point(8, 1694)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 109
+        Me.ListBox5.TabIndex = 110
         '
         'TextBox49
         '
-        Me.TextBox49.Location = New System.Drawing.Point(214, 1688)
+        Me.TextBox49.Location = New System.Drawing.Point(214, 1694)
         Me.TextBox49.Name = "TextBox49"
         Me.TextBox49.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox49.TabIndex = 110
+        Me.TextBox49.TabIndex = 111
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(370, 1688)
+        Me.TextBox45.Location = New System.Drawing.Point(370, 1694)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox45.TabIndex = 111
+        Me.TextBox45.TabIndex = 112
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(526, 1688)
+        Me.PictureBox8.Location = New System.Drawing.Point(526, 1694)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 112
+        Me.PictureBox8.TabIndex = 113
         '
         'ListView7
         '
         Me.ListView7.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader34, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41})
         Me.ListView7.FullRowSelect = True
         Me.ListView7.HideSelection = False
-        Me.ListView7.Location = New System.Drawing.Point(8, 1789)
+        Me.ListView7.Location = New System.Drawing.Point(8, 1795)
         Me.ListView7.Name = "ListView7"
         Me.ListView7.Size = New System.Drawing.Size(450, 150)
-        Me.ListView7.TabIndex = 113
+        Me.ListView7.TabIndex = 114
         '
         'ColumnHeader34
         '
@@ -2212,10 +2211,10 @@ Partial Class Form167
         Me.TabControl2.Controls.Add(Me.TabControlPanel4)
         Me.TabControl2.Controls.Add(Me.TabControlPanel5)
         Me.TabControl2.Controls.Add(Me.TabControlPanel8)
-        Me.TabControl2.Location = New System.Drawing.Point(8, 1945)
+        Me.TabControl2.Location = New System.Drawing.Point(8, 1951)
         Me.TabControl2.Name = "TabControl2"
         Me.TabControl2.Size = New System.Drawing.Size(962, 70)
-        Me.TabControl2.TabIndex = 114
+        Me.TabControl2.TabIndex = 115
         Me.TabControl2.SelectedTabIndex = 0
         Me.TabControl2.Tabs.Add(Me.TabItem3)
         Me.TabControl2.Tabs.Add(Me.TabItem4)
@@ -2280,64 +2279,64 @@ Partial Class Form167
         '
         'ListBox8
         '
-        Me.ListBox8.Location = New System.Drawing.Point(8, 2021)
+        Me.ListBox8.Location = New System.Drawing.Point(8, 2027)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 115
+        Me.ListBox8.TabIndex = 116
         '
         'RadioButton10
         '
-        Me.RadioButton10.Location = New System.Drawing.Point(214, 2021)
+        Me.RadioButton10.Location = New System.Drawing.Point(214, 2027)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton10.TabIndex = 116
+        Me.RadioButton10.TabIndex = 117
         Me.RadioButton10.Text = "RadioButton10"
         '
         'RadioButton11
         '
-        Me.RadioButton11.Location = New System.Drawing.Point(360, 2021)
+        Me.RadioButton11.Location = New System.Drawing.Point(360, 2027)
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton11.TabIndex = 117
+        Me.RadioButton11.TabIndex = 118
         Me.RadioButton11.Text = "RadioButton11"
         '
         'RadioButton12
         '
-        Me.RadioButton12.Location = New System.Drawing.Point(506, 2021)
+        Me.RadioButton12.Location = New System.Drawing.Point(506, 2027)
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton12.TabIndex = 118
+        Me.RadioButton12.TabIndex = 119
         Me.RadioButton12.Text = "RadioButton12"
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(652, 2021)
+        Me.RadioButton3.Location = New System.Drawing.Point(652, 2027)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 119
+        Me.RadioButton3.TabIndex = 120
         Me.RadioButton3.Text = "RadioButton3"
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(798, 2021)
+        Me.RadioButton4.Location = New System.Drawing.Point(798, 2027)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 120
+        Me.RadioButton4.TabIndex = 121
         Me.RadioButton4.Text = "RadioButton4"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(8, 2122)
+        Me.TextBox18.Location = New System.Drawing.Point(8, 2128)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 121
+        Me.TextBox18.TabIndex = 122
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(164, 2122)
+        Me.Label120.Location = New System.Drawing.Point(164, 2128)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
-        Me.Label120.TabIndex = 122
+        Me.Label120.TabIndex = 123
         Me.Label120.Text = "Label120"
         '
         'Panel5
@@ -2345,10 +2344,10 @@ Partial Class Form167
         Me.Panel5.Controls.Add(Me.RadioButton8)
         Me.Panel5.Controls.Add(Me.RadioButton7)
         Me.Panel5.Controls.Add(Me.RadioButton9)
-        Me.Panel5.Location = New System.Drawing.Point(290, 2122)
+        Me.Panel5.Location = New System.Drawing.Point(290, 2128)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 58)
-        Me.Panel5.TabIndex = 123
+        Me.Panel5.TabIndex = 124
         '
         'RadioButton8
         '
@@ -2475,6 +2474,7 @@ Partial Class Form167
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.Label175)
         Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.Label24)

@@ -177,6 +177,7 @@ Partial Class Form176
         Me.Label31 = New System.Windows.Forms.Label()
         Me.Label175 = New System.Windows.Forms.Label()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
         Me.Label24 = New System.Windows.Forms.Label()
@@ -289,7 +290,6 @@ Partial Class Form176
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.TextBox15 = New System.Windows.Forms.TextBox()
         Me.Label43 = New System.Windows.Forms.Label()
         Me.TextBox20 = New System.Windows.Forms.TextBox()
@@ -1060,74 +1060,82 @@ Partial Class Form176
         Me.CheckBox1.TabIndex = 34
         Me.CheckBox1.Text = "CheckBox1"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(280, 461)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 35
+        Me.Button1.Text = "Button1"
+        '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(280, 461)
+        Me.Label10.Location = New System.Drawing.Point(386, 461)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 35
+        Me.Label10.TabIndex = 36
         Me.Label10.Text = "Label10"
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(406, 461)
+        Me.Label74.Location = New System.Drawing.Point(512, 461)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 36
+        Me.Label74.TabIndex = 37
         Me.Label74.Text = "Label74"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(532, 461)
+        Me.Label24.Location = New System.Drawing.Point(638, 461)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 37
+        Me.Label24.TabIndex = 38
         Me.Label24.Text = "Label24"
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(658, 461)
+        Me.ComboBox5.Location = New System.Drawing.Point(764, 461)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 38
+        Me.ComboBox5.TabIndex = 39
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(814, 461)
+        Me.CheckBox2.Location = New System.Drawing.Point(8, 493)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 39
+        Me.CheckBox2.TabIndex = 40
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(8, 488)
+        Me.Button3.Location = New System.Drawing.Point(154, 493)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 40
+        Me.Button3.TabIndex = 41
         Me.Button3.Text = "Button3"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(114, 488)
+        Me.ListBox3.Location = New System.Drawing.Point(260, 493)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 41
+        Me.ListBox3.TabIndex = 42
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(320, 488)
+        Me.Label11.Location = New System.Drawing.Point(466, 493)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 42
+        Me.Label11.TabIndex = 43
         Me.Label11.Text = "Label11"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(446, 488)
+        Me.ProgressBar1.Location = New System.Drawing.Point(592, 493)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 43
+        Me.ProgressBar1.TabIndex = 44
         '
         'ContextMenuStrip1
         '
@@ -1257,26 +1265,26 @@ Partial Class Form176
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(602, 488)
+        Me.Label12.Location = New System.Drawing.Point(748, 493)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 44
+        Me.Label12.TabIndex = 45
         Me.Label12.Text = ""
         '
         'ComboBox6
         '
         Me.ComboBox6.Items.AddRange(New Object() {"مستهلك", "مفرق", "تصدير", "موزع", "1/2جملة", "جملة", "آخر بيع", "سعرآخر بيع للزبون", "السعر الوسطي", "آخر شراء", "1/2 جملة"})
-        Me.ComboBox6.Location = New System.Drawing.Point(728, 488)
+        Me.ComboBox6.Location = New System.Drawing.Point(8, 594)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 45
+        Me.ComboBox6.TabIndex = 46
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(8, 589)
+        Me.Label13.Location = New System.Drawing.Point(164, 594)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 46
+        Me.Label13.TabIndex = 47
         Me.Label13.Text = "Label13"
         '
         'Panel1
@@ -1284,7 +1292,7 @@ Partial Class Form176
         Me.Panel1.Location = New System.Drawing.Point(130, 83)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 47
+        Me.Panel1.TabIndex = 48
         Me.Panel1.Visible = False
         '
         'DataGridView1
@@ -1292,10 +1300,10 @@ Partial Class Form176
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column15, Me.Column25, Me.Column12, Me.Column13, Me.Column21, Me.Column56, Me.Column22, Me.Column23, Me.Column57, Me.Column3, Me.Column14, Me.Column4, Me.Column19, Me.Column7, Me.Column8, Me.Column9, Me.Column29, Me.Column43, Me.Column10, Me.Column44, Me.Column49, Me.Column55, Me.Column17, Me.Column11, Me.Column18, Me.Column5, Me.Column6, Me.Column20, Me.Column24, Me.Column26, Me.Column28, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.CalendarColumn1, Me.Column16, Me.DataGridViewTextBoxColumn40, Me.DataGridViewTextBoxColumn41, Me.DataGridViewTextBoxColumn42, Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22, Me.DataGridViewTextBoxColumn44, Me.DataGridViewTextBoxColumn45, Me.DataGridViewTextBoxColumn46, Me.DataGridViewTextBoxColumn47, Me.DataGridViewTextBoxColumn48})
-        Me.DataGridView1.Location = New System.Drawing.Point(134, 589)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 621)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 48
+        Me.DataGridView1.TabIndex = 49
         '
         'DataGridViewTextBoxColumn1
         '
@@ -1584,113 +1592,112 @@ Partial Class Form176
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(8, 795)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 621)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 49
+        Me.TextBox3.TabIndex = 50
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(164, 795)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 827)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 50
+        Me.TextBox5.TabIndex = 51
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(320, 795)
+        Me.Label21.Location = New System.Drawing.Point(164, 827)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 51
+        Me.Label21.TabIndex = 52
         Me.Label21.Text = "Label21"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(446, 795)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 827)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 52
+        Me.DateTimePicker2.TabIndex = 53
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(602, 795)
+        Me.Button4.Location = New System.Drawing.Point(446, 827)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 53
+        Me.Button4.TabIndex = 54
         Me.Button4.Text = "Button4"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(708, 795)
+        Me.Label25.Location = New System.Drawing.Point(552, 827)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 54
+        Me.Label25.TabIndex = 55
         Me.Label25.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(834, 795)
+        Me.Label32.Location = New System.Drawing.Point(678, 827)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 55
+        Me.Label32.TabIndex = 56
         Me.Label32.Text = "Label32"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(8, 827)
+        Me.Label33.Location = New System.Drawing.Point(804, 827)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 56
+        Me.Label33.TabIndex = 57
         Me.Label33.Text = ""
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(134, 827)
+        Me.Label34.Location = New System.Drawing.Point(8, 859)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 57
+        Me.Label34.TabIndex = 58
         Me.Label34.Text = ""
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(260, 827)
+        Me.Button5.Location = New System.Drawing.Point(134, 859)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 58
+        Me.Button5.TabIndex = 59
         Me.Button5.Text = "Button5"
         '
         'ComboBox10
         '
-        Me.ComboBox10.Location = New System.Drawing.Point(366, 827)
+        Me.ComboBox10.Location = New System.Drawing.Point(240, 859)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox10.TabIndex = 59
+        Me.ComboBox10.TabIndex = 60
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(522, 827)
+        Me.Label37.Location = New System.Drawing.Point(396, 859)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 60
+        Me.Label37.TabIndex = 61
         Me.Label37.Text = "Label37"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(648, 827)
+        Me.Label36.Location = New System.Drawing.Point(522, 859)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 61
+        Me.Label36.TabIndex = 62
         Me.Label36.Text = "Label36"
         '
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(336, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
-        Me.Panel3.TabIndex = 62
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
+        Me.Panel3.TabIndex = 63
         Me.Panel3.Visible = False
         '
         'TextBox10
@@ -1708,110 +1715,102 @@ Partial Class Form176
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 38)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
-        '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(774, 827)
+        Me.TextBox15.Location = New System.Drawing.Point(648, 859)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox15.TabIndex = 63
+        Me.TextBox15.TabIndex = 64
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(8, 859)
+        Me.Label43.Location = New System.Drawing.Point(804, 859)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 64
+        Me.Label43.TabIndex = 65
         Me.Label43.Text = "Label43"
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(134, 859)
+        Me.TextBox20.Location = New System.Drawing.Point(8, 891)
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox20.TabIndex = 65
+        Me.TextBox20.TabIndex = 66
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(290, 859)
+        Me.ComboBox11.Location = New System.Drawing.Point(164, 891)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox11.TabIndex = 66
+        Me.ComboBox11.TabIndex = 67
         '
         'ComboBox20
         '
-        Me.ComboBox20.Location = New System.Drawing.Point(446, 859)
+        Me.ComboBox20.Location = New System.Drawing.Point(320, 891)
         Me.ComboBox20.Name = "ComboBox20"
         Me.ComboBox20.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox20.TabIndex = 67
+        Me.ComboBox20.TabIndex = 68
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(602, 859)
+        Me.TextBox4.Location = New System.Drawing.Point(476, 891)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 68
+        Me.TextBox4.TabIndex = 69
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(758, 859)
+        Me.Label35.Location = New System.Drawing.Point(632, 891)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 69
+        Me.Label35.TabIndex = 70
         Me.Label35.Text = "Label35"
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(8, 886)
+        Me.CheckBox6.Location = New System.Drawing.Point(758, 891)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox6.TabIndex = 70
+        Me.CheckBox6.TabIndex = 71
         Me.CheckBox6.Text = "CheckBox6"
         '
         'ComboBox14
         '
-        Me.ComboBox14.Location = New System.Drawing.Point(154, 886)
+        Me.ComboBox14.Location = New System.Drawing.Point(8, 918)
         Me.ComboBox14.Name = "ComboBox14"
         Me.ComboBox14.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox14.TabIndex = 71
+        Me.ComboBox14.TabIndex = 72
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(310, 886)
+        Me.Label15.Location = New System.Drawing.Point(164, 918)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 72
+        Me.Label15.TabIndex = 73
         Me.Label15.Text = "Label15"
         '
         'ButtonX3
         '
-        Me.ButtonX3.Location = New System.Drawing.Point(436, 886)
+        Me.ButtonX3.Location = New System.Drawing.Point(290, 918)
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX3.TabIndex = 73
+        Me.ButtonX3.TabIndex = 74
         Me.ButtonX3.Text = "ButtonX3"
         '
         'ButtonX2
         '
-        Me.ButtonX2.Location = New System.Drawing.Point(542, 886)
+        Me.ButtonX2.Location = New System.Drawing.Point(396, 918)
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX2.TabIndex = 74
+        Me.ButtonX2.TabIndex = 75
         Me.ButtonX2.Text = "ButtonX2"
         '
         'ButtonX1
         '
-        Me.ButtonX1.Location = New System.Drawing.Point(648, 886)
+        Me.ButtonX1.Location = New System.Drawing.Point(502, 918)
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX1.TabIndex = 75
+        Me.ButtonX1.TabIndex = 76
         Me.ButtonX1.Text = "ButtonX1"
         '
         'MenuStrip1
@@ -1820,7 +1819,7 @@ Partial Class Form176
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 76
+        Me.MenuStrip1.TabIndex = 77
         '
         'ToolStripMenuItem
         '
@@ -1875,434 +1874,434 @@ Partial Class Form176
         'ComboBox21
         '
         Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات"})
-        Me.ComboBox21.Location = New System.Drawing.Point(754, 886)
+        Me.ComboBox21.Location = New System.Drawing.Point(608, 918)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox21.TabIndex = 77
+        Me.ComboBox21.TabIndex = 78
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(8, 918)
+        Me.Label16.Location = New System.Drawing.Point(764, 918)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 78
+        Me.Label16.TabIndex = 79
         Me.Label16.Text = "Label16"
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(134, 918)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 950)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 79
+        Me.ListBox7.TabIndex = 80
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(340, 918)
+        Me.ListBox6.Location = New System.Drawing.Point(214, 950)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 80
+        Me.ListBox6.TabIndex = 81
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(546, 918)
+        Me.ListBox5.Location = New System.Drawing.Point(420, 950)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 81
+        Me.ListBox5.TabIndex = 82
         '
         'TextBox49
         '
-        Me.TextBox49.Location = New System.Drawing.Point(752, 918)
+        Me.TextBox49.Location = New System.Drawing.Point(626, 950)
         Me.TextBox49.Name = "TextBox49"
         Me.TextBox49.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox49.TabIndex = 82
+        Me.TextBox49.TabIndex = 83
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(8, 1019)
+        Me.TextBox45.Location = New System.Drawing.Point(782, 950)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox45.TabIndex = 83
+        Me.TextBox45.TabIndex = 84
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(164, 1019)
+        Me.PictureBox8.Location = New System.Drawing.Point(8, 1051)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 84
+        Me.PictureBox8.TabIndex = 85
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(270, 1019)
+        Me.PictureBox9.Location = New System.Drawing.Point(114, 1051)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 85
+        Me.PictureBox9.TabIndex = 86
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(376, 1019)
+        Me.TextBox42.Location = New System.Drawing.Point(220, 1051)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox42.TabIndex = 86
+        Me.TextBox42.TabIndex = 87
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(532, 1019)
+        Me.PictureBox7.Location = New System.Drawing.Point(376, 1051)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 87
+        Me.PictureBox7.TabIndex = 88
         '
         'Panel2
         '
         Me.Panel2.Location = New System.Drawing.Point(610, 83)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(200, 40)
-        Me.Panel2.TabIndex = 88
+        Me.Panel2.TabIndex = 89
         Me.Panel2.Visible = False
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(638, 1019)
+        Me.Label26.Location = New System.Drawing.Point(482, 1051)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 89
+        Me.Label26.TabIndex = 90
         Me.Label26.Text = ""
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(764, 1019)
+        Me.Label38.Location = New System.Drawing.Point(608, 1051)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 90
+        Me.Label38.TabIndex = 91
         Me.Label38.Text = "Label38"
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(8, 1105)
+        Me.TextBox41.Location = New System.Drawing.Point(734, 1051)
         Me.TextBox41.Name = "TextBox41"
         Me.TextBox41.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox41.TabIndex = 91
+        Me.TextBox41.TabIndex = 92
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(164, 1105)
+        Me.Label50.Location = New System.Drawing.Point(8, 1137)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 92
+        Me.Label50.TabIndex = 93
         Me.Label50.Text = "Label50"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(290, 1105)
+        Me.TextBox40.Location = New System.Drawing.Point(134, 1137)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 93
+        Me.TextBox40.TabIndex = 94
         '
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
-        Me.ComboBox1.Location = New System.Drawing.Point(446, 1105)
+        Me.ComboBox1.Location = New System.Drawing.Point(290, 1137)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 94
+        Me.ComboBox1.TabIndex = 95
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(512, 1178)
+        Me.ListBox2.Location = New System.Drawing.Point(260, 1210)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 95
+        Me.ListBox2.TabIndex = 96
         Me.ListBox2.Visible = False
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(602, 1105)
+        Me.Label29.Location = New System.Drawing.Point(446, 1137)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 96
+        Me.Label29.TabIndex = 97
         Me.Label29.Text = ""
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(728, 1105)
+        Me.Label28.Location = New System.Drawing.Point(572, 1137)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 97
+        Me.Label28.TabIndex = 98
         Me.Label28.Text = "Label28"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(8, 1132)
+        Me.TextBox7.Location = New System.Drawing.Point(698, 1137)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 98
+        Me.TextBox7.TabIndex = 99
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(164, 1132)
+        Me.Label27.Location = New System.Drawing.Point(854, 1137)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 99
+        Me.Label27.TabIndex = 100
         Me.Label27.Text = "Label27"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(290, 1132)
+        Me.TextBox6.Location = New System.Drawing.Point(8, 1164)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 100
+        Me.TextBox6.TabIndex = 101
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(446, 1132)
+        Me.Label65.Location = New System.Drawing.Point(164, 1164)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 101
+        Me.Label65.TabIndex = 102
         Me.Label65.Text = "Label65"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(572, 1132)
+        Me.Label22.Location = New System.Drawing.Point(290, 1164)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 102
+        Me.Label22.TabIndex = 103
         Me.Label22.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(698, 1132)
+        Me.Label20.Location = New System.Drawing.Point(416, 1164)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 103
+        Me.Label20.TabIndex = 104
         Me.Label20.Text = "Label20"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(824, 1132)
+        Me.Label19.Location = New System.Drawing.Point(542, 1164)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 104
+        Me.Label19.TabIndex = 105
         Me.Label19.Text = "Label19"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(8, 1158)
+        Me.Label8.Location = New System.Drawing.Point(668, 1164)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 105
+        Me.Label8.TabIndex = 106
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(134, 1158)
+        Me.Label7.Location = New System.Drawing.Point(794, 1164)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 106
+        Me.Label7.TabIndex = 107
         Me.Label7.Text = "Label7"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(260, 1158)
+        Me.Label6.Location = New System.Drawing.Point(8, 1190)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 107
+        Me.Label6.TabIndex = 108
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(386, 1158)
+        Me.Label5.Location = New System.Drawing.Point(134, 1190)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 108
+        Me.Label5.TabIndex = 109
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(512, 1158)
+        Me.TextBox2.Location = New System.Drawing.Point(260, 1190)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 109
+        Me.TextBox2.TabIndex = 110
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(668, 1158)
+        Me.Label4.Location = New System.Drawing.Point(416, 1190)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 110
+        Me.Label4.TabIndex = 111
         Me.Label4.Text = "Label4"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(794, 1158)
+        Me.TextBox8.Location = New System.Drawing.Point(542, 1190)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 111
+        Me.TextBox8.TabIndex = 112
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 1184)
+        Me.Label30.Location = New System.Drawing.Point(698, 1190)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 112
+        Me.Label30.TabIndex = 113
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(134, 1184)
+        Me.ComboBox2.Location = New System.Drawing.Point(824, 1190)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 113
+        Me.ComboBox2.TabIndex = 114
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(290, 1184)
+        Me.ListBox4.Location = New System.Drawing.Point(8, 1217)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 114
+        Me.ListBox4.TabIndex = 115
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(496, 1184)
+        Me.Label2.Location = New System.Drawing.Point(214, 1217)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 115
+        Me.Label2.TabIndex = 116
         Me.Label2.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(622, 1184)
+        Me.Label45.Location = New System.Drawing.Point(340, 1217)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 116
+        Me.Label45.TabIndex = 117
         Me.Label45.Text = "Label45"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(748, 1184)
+        Me.Label1.Location = New System.Drawing.Point(466, 1217)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 117
+        Me.Label1.TabIndex = 118
         Me.Label1.Text = "Label1"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(8, 1285)
+        Me.Label48.Location = New System.Drawing.Point(592, 1217)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 118
+        Me.Label48.TabIndex = 119
         Me.Label48.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(134, 1285)
+        Me.Label49.Location = New System.Drawing.Point(718, 1217)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 119
+        Me.Label49.TabIndex = 120
         Me.Label49.Text = "Label49"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(260, 1285)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(844, 1217)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 120
+        Me.DomainUpDown1.TabIndex = 121
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(386, 1285)
+        Me.Label207.Location = New System.Drawing.Point(8, 1318)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 121
+        Me.Label207.TabIndex = 122
         Me.Label207.Text = "Label207"
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(512, 1285)
+        Me.ComboBox4.Location = New System.Drawing.Point(134, 1318)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 122
+        Me.ComboBox4.TabIndex = 123
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(668, 1285)
+        Me.Label80.Location = New System.Drawing.Point(290, 1318)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 123
+        Me.Label80.TabIndex = 124
         Me.Label80.Text = "Label80"
         '
         'ListBox13
         '
-        Me.ListBox13.Location = New System.Drawing.Point(8, 1312)
+        Me.ListBox13.Location = New System.Drawing.Point(416, 1318)
         Me.ListBox13.Name = "ListBox13"
         Me.ListBox13.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox13.TabIndex = 124
+        Me.ListBox13.TabIndex = 125
         '
         'ComboBox9
         '
-        Me.ComboBox9.Location = New System.Drawing.Point(214, 1312)
+        Me.ComboBox9.Location = New System.Drawing.Point(622, 1318)
         Me.ComboBox9.Name = "ComboBox9"
         Me.ComboBox9.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox9.TabIndex = 125
+        Me.ComboBox9.TabIndex = 126
         '
         'ComboBox8
         '
-        Me.ComboBox8.Location = New System.Drawing.Point(370, 1312)
+        Me.ComboBox8.Location = New System.Drawing.Point(778, 1318)
         Me.ComboBox8.Name = "ComboBox8"
         Me.ComboBox8.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox8.TabIndex = 126
+        Me.ComboBox8.TabIndex = 127
         '
         'Label125
         '
-        Me.Label125.Location = New System.Drawing.Point(526, 1312)
+        Me.Label125.Location = New System.Drawing.Point(8, 1419)
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
-        Me.Label125.TabIndex = 127
+        Me.Label125.TabIndex = 128
         Me.Label125.Text = "Label125"
         '
         'Label126
         '
-        Me.Label126.Location = New System.Drawing.Point(652, 1312)
+        Me.Label126.Location = New System.Drawing.Point(134, 1419)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
-        Me.Label126.TabIndex = 128
+        Me.Label126.TabIndex = 129
         Me.Label126.Text = "Label126"
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(778, 1312)
+        Me.ComboBox7.Location = New System.Drawing.Point(260, 1419)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox7.TabIndex = 129
+        Me.ComboBox7.TabIndex = 130
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(8, 1413)
+        Me.RadioButton3.Location = New System.Drawing.Point(416, 1419)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 130
+        Me.RadioButton3.TabIndex = 131
         Me.RadioButton3.Text = "RadioButton3"
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(154, 1413)
+        Me.RadioButton4.Location = New System.Drawing.Point(562, 1419)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 131
+        Me.RadioButton4.TabIndex = 132
         Me.RadioButton4.Text = "RadioButton4"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(300, 1413)
+        Me.TextBox18.Location = New System.Drawing.Point(708, 1419)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 132
+        Me.TextBox18.TabIndex = 133
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(456, 1413)
+        Me.Label120.Location = New System.Drawing.Point(8, 1446)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
-        Me.Label120.TabIndex = 133
+        Me.Label120.TabIndex = 134
         Me.Label120.Text = "Label120"
         '
         'Panel4
@@ -2310,10 +2309,10 @@ Partial Class Form176
         Me.Panel4.Controls.Add(Me.RadioButton8)
         Me.Panel4.Controls.Add(Me.RadioButton7)
         Me.Panel4.Controls.Add(Me.RadioButton6)
-        Me.Panel4.Location = New System.Drawing.Point(582, 1413)
+        Me.Panel4.Location = New System.Drawing.Point(134, 1446)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(298, 58)
-        Me.Panel4.TabIndex = 134
+        Me.Panel4.TabIndex = 135
         '
         'RadioButton8
         '
@@ -2448,6 +2447,7 @@ Partial Class Form176
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.Label175)
         Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.Label24)

@@ -62,6 +62,7 @@ Partial Class Form177
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -181,7 +182,6 @@ Partial Class Form177
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label45 = New System.Windows.Forms.Label()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
@@ -251,12 +251,20 @@ Partial Class Form177
         Me.ContextMenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(8, 58)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 0
+        Me.Button1.Text = "Button1"
+        '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(8, 58)
+        Me.Label40.Location = New System.Drawing.Point(114, 58)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 0
+        Me.Label40.TabIndex = 1
         Me.Label40.Text = "Label40"
         '
         'DataGridViewTextBoxColumn1
@@ -394,56 +402,56 @@ Partial Class Form177
         Me.GroupBox23.Location = New System.Drawing.Point(8, 58)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox23.TabIndex = 1
+        Me.GroupBox23.TabIndex = 2
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
         'Button52
         '
-        Me.Button52.Location = New System.Drawing.Point(134, 58)
+        Me.Button52.Location = New System.Drawing.Point(240, 58)
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
-        Me.Button52.TabIndex = 2
+        Me.Button52.TabIndex = 3
         Me.Button52.Text = "Button52"
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(240, 58)
+        Me.Button51.Location = New System.Drawing.Point(346, 58)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 3
+        Me.Button51.TabIndex = 4
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(346, 58)
+        Me.Label218.Location = New System.Drawing.Point(452, 58)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 4
+        Me.Label218.TabIndex = 5
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(472, 58)
+        Me.Label186.Location = New System.Drawing.Point(578, 58)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 5
+        Me.Label186.TabIndex = 6
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(598, 58)
+        Me.Label185.Location = New System.Drawing.Point(704, 58)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 6
+        Me.Label185.TabIndex = 7
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(724, 58)
+        Me.Label191.Location = New System.Drawing.Point(830, 58)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 7
+        Me.Label191.TabIndex = 8
         Me.Label191.Text = "Label191"
         '
         'GroupBox22
@@ -453,7 +461,7 @@ Partial Class Form177
         Me.GroupBox22.Location = New System.Drawing.Point(8, 90)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(222, 54)
-        Me.GroupBox22.TabIndex = 8
+        Me.GroupBox22.TabIndex = 9
         Me.GroupBox22.Text = "GroupBox22"
         '
         'Button9
@@ -480,7 +488,7 @@ Partial Class Form177
         Me.ListView3.Location = New System.Drawing.Point(236, 90)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
-        Me.ListView3.TabIndex = 9
+        Me.ListView3.TabIndex = 10
         '
         'ColumnHeader22
         '
@@ -535,7 +543,7 @@ Partial Class Form177
         Me.ListView2.Location = New System.Drawing.Point(8, 246)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 10
+        Me.ListView2.TabIndex = 11
         '
         'ColumnHeader20
         '
@@ -573,7 +581,7 @@ Partial Class Form177
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip2.TabIndex = 11
+        Me.ToolStrip2.TabIndex = 12
         '
         'ToolStripButton10
         '
@@ -651,7 +659,7 @@ Partial Class Form177
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 12
+        Me.ToolStrip1.TabIndex = 13
         '
         'ToolStripButton1
         '
@@ -696,7 +704,7 @@ Partial Class Form177
         Me.DataGridView1.Location = New System.Drawing.Point(8, 402)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 13
+        Me.DataGridView1.TabIndex = 14
         '
         'Column1
         '
@@ -813,21 +821,21 @@ Partial Class Form177
         Me.TextBox3.Location = New System.Drawing.Point(774, 402)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 14
+        Me.TextBox3.TabIndex = 15
         '
         'TextBox7
         '
         Me.TextBox7.Location = New System.Drawing.Point(8, 608)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 15
+        Me.TextBox7.TabIndex = 16
         '
         'Label27
         '
         Me.Label27.Location = New System.Drawing.Point(164, 608)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 16
+        Me.Label27.TabIndex = 17
         Me.Label27.Text = "Label27"
         '
         'Label5
@@ -835,7 +843,7 @@ Partial Class Form177
         Me.Label5.Location = New System.Drawing.Point(290, 608)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 17
+        Me.Label5.TabIndex = 18
         Me.Label5.Text = "Label5"
         '
         'DomainUpDown1
@@ -844,14 +852,14 @@ Partial Class Form177
         Me.DomainUpDown1.Location = New System.Drawing.Point(416, 608)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 18
+        Me.DomainUpDown1.TabIndex = 19
         '
         'Label207
         '
         Me.Label207.Location = New System.Drawing.Point(542, 608)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 19
+        Me.Label207.TabIndex = 20
         Me.Label207.Text = "Label207"
         '
         'DateTimePicker2
@@ -859,28 +867,28 @@ Partial Class Form177
         Me.DateTimePicker2.Location = New System.Drawing.Point(668, 608)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 20
+        Me.DateTimePicker2.TabIndex = 21
         '
         'ComboBox2
         '
         Me.ComboBox2.Location = New System.Drawing.Point(824, 608)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 21
+        Me.ComboBox2.TabIndex = 22
         '
         'DateTimePicker1
         '
         Me.DateTimePicker1.Location = New System.Drawing.Point(8, 635)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 22
+        Me.DateTimePicker1.TabIndex = 23
         '
         'Label8
         '
         Me.Label8.Location = New System.Drawing.Point(164, 635)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 23
+        Me.Label8.TabIndex = 24
         Me.Label8.Text = "Label8"
         '
         'Label6
@@ -888,7 +896,7 @@ Partial Class Form177
         Me.Label6.Location = New System.Drawing.Point(290, 635)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 24
+        Me.Label6.TabIndex = 25
         Me.Label6.Text = "Label6"
         '
         'Button5
@@ -896,7 +904,7 @@ Partial Class Form177
         Me.Button5.Location = New System.Drawing.Point(416, 635)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 25
+        Me.Button5.TabIndex = 26
         Me.Button5.Text = "Button5"
         '
         'TextBox5
@@ -904,14 +912,14 @@ Partial Class Form177
         Me.TextBox5.Location = New System.Drawing.Point(522, 635)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 26
+        Me.TextBox5.TabIndex = 27
         '
         'Label21
         '
         Me.Label21.Location = New System.Drawing.Point(678, 635)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 27
+        Me.Label21.TabIndex = 28
         Me.Label21.Text = "Label21"
         '
         'Label47
@@ -919,7 +927,7 @@ Partial Class Form177
         Me.Label47.Location = New System.Drawing.Point(804, 635)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 28
+        Me.Label47.TabIndex = 29
         Me.Label47.Text = ""
         '
         'Label61
@@ -927,7 +935,7 @@ Partial Class Form177
         Me.Label61.Location = New System.Drawing.Point(8, 667)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 29
+        Me.Label61.TabIndex = 30
         Me.Label61.Text = "Label61"
         '
         'Label2
@@ -935,7 +943,7 @@ Partial Class Form177
         Me.Label2.Location = New System.Drawing.Point(134, 667)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 30
+        Me.Label2.TabIndex = 31
         Me.Label2.Text = ""
         '
         'Label45
@@ -943,41 +951,32 @@ Partial Class Form177
         Me.Label45.Location = New System.Drawing.Point(260, 667)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 31
+        Me.Label45.TabIndex = 32
         Me.Label45.Text = "Label45"
         '
         'Panel3
         '
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
         Me.Panel3.Location = New System.Drawing.Point(214, 58)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
-        Me.Panel3.TabIndex = 32
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
+        Me.Panel3.TabIndex = 33
         Me.Panel3.Visible = False
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 6)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "Button1"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(112, 6)
+        Me.TextBox10.Location = New System.Drawing.Point(6, 6)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(6, 38)
+        Me.Button2.Location = New System.Drawing.Point(162, 6)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 2
+        Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
         '
         'DataGridView2
@@ -988,7 +987,7 @@ Partial Class Form177
         Me.DataGridView2.Location = New System.Drawing.Point(8, 693)
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView2.TabIndex = 33
+        Me.DataGridView2.TabIndex = 34
         '
         'Column53
         '
@@ -1055,7 +1054,7 @@ Partial Class Form177
         Me.Label44.Location = New System.Drawing.Point(774, 693)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 34
+        Me.Label44.TabIndex = 35
         Me.Label44.Text = "Label44"
         '
         'Button3
@@ -1063,7 +1062,7 @@ Partial Class Form177
         Me.Button3.Location = New System.Drawing.Point(8, 899)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 35
+        Me.Button3.TabIndex = 36
         Me.Button3.Text = "Button3"
         '
         'Label10
@@ -1071,7 +1070,7 @@ Partial Class Form177
         Me.Label10.Location = New System.Drawing.Point(114, 899)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 36
+        Me.Label10.TabIndex = 37
         Me.Label10.Text = "Label10"
         '
         'Label31
@@ -1079,7 +1078,7 @@ Partial Class Form177
         Me.Label31.Location = New System.Drawing.Point(240, 899)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 37
+        Me.Label31.TabIndex = 38
         Me.Label31.Text = ""
         '
         'CheckBox2
@@ -1087,7 +1086,7 @@ Partial Class Form177
         Me.CheckBox2.Location = New System.Drawing.Point(366, 899)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 38
+        Me.CheckBox2.TabIndex = 39
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Label175
@@ -1095,7 +1094,7 @@ Partial Class Form177
         Me.Label175.Location = New System.Drawing.Point(512, 899)
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
-        Me.Label175.TabIndex = 39
+        Me.Label175.TabIndex = 40
         Me.Label175.Text = "Label175"
         '
         'ComboBox5
@@ -1103,14 +1102,14 @@ Partial Class Form177
         Me.ComboBox5.Location = New System.Drawing.Point(638, 899)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 40
+        Me.ComboBox5.TabIndex = 41
         '
         'CheckBox1
         '
         Me.CheckBox1.Location = New System.Drawing.Point(794, 899)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox1.TabIndex = 41
+        Me.CheckBox1.TabIndex = 42
         Me.CheckBox1.Text = "CheckBox1"
         '
         'Label24
@@ -1118,7 +1117,7 @@ Partial Class Form177
         Me.Label24.Location = New System.Drawing.Point(8, 931)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 42
+        Me.Label24.TabIndex = 43
         Me.Label24.Text = "Label24"
         '
         'Label74
@@ -1126,7 +1125,7 @@ Partial Class Form177
         Me.Label74.Location = New System.Drawing.Point(134, 931)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 43
+        Me.Label74.TabIndex = 44
         Me.Label74.Text = "Label74"
         '
         'ProgressBar1
@@ -1134,14 +1133,14 @@ Partial Class Form177
         Me.ProgressBar1.Location = New System.Drawing.Point(260, 931)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 44
+        Me.ProgressBar1.TabIndex = 45
         '
         'PictureBox1
         '
         Me.PictureBox1.Location = New System.Drawing.Point(416, 931)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 45
+        Me.PictureBox1.TabIndex = 46
         '
         'ContextMenuStrip1
         '
@@ -1184,14 +1183,14 @@ Partial Class Form177
         Me.TextBox2.Location = New System.Drawing.Point(522, 931)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 46
+        Me.TextBox2.TabIndex = 47
         '
         'Label4
         '
         Me.Label4.Location = New System.Drawing.Point(678, 931)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 47
+        Me.Label4.TabIndex = 48
         Me.Label4.Text = "Label4"
         '
         'Label1
@@ -1199,7 +1198,7 @@ Partial Class Form177
         Me.Label1.Location = New System.Drawing.Point(804, 931)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 48
+        Me.Label1.TabIndex = 49
         Me.Label1.Text = "Label1"
         '
         'ListBox2
@@ -1207,7 +1206,7 @@ Partial Class Form177
         Me.ListBox2.Location = New System.Drawing.Point(522, 951)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 49
+        Me.ListBox2.TabIndex = 50
         Me.ListBox2.Visible = False
         '
         'ComboBox19
@@ -1215,14 +1214,14 @@ Partial Class Form177
         Me.ComboBox19.Location = New System.Drawing.Point(8, 1017)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 50
+        Me.ComboBox19.TabIndex = 51
         '
         'Label55
         '
         Me.Label55.Location = New System.Drawing.Point(164, 1017)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 51
+        Me.Label55.TabIndex = 52
         Me.Label55.Text = "Label55"
         '
         'Label3
@@ -1230,7 +1229,7 @@ Partial Class Form177
         Me.Label3.Location = New System.Drawing.Point(290, 1017)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 52
+        Me.Label3.TabIndex = 53
         Me.Label3.Text = ""
         '
         'Label7
@@ -1238,7 +1237,7 @@ Partial Class Form177
         Me.Label7.Location = New System.Drawing.Point(416, 1017)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 53
+        Me.Label7.TabIndex = 54
         Me.Label7.Text = "Label7"
         '
         'ComboBox10
@@ -1246,14 +1245,14 @@ Partial Class Form177
         Me.ComboBox10.Location = New System.Drawing.Point(542, 1017)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox10.TabIndex = 54
+        Me.ComboBox10.TabIndex = 55
         '
         'Label37
         '
         Me.Label37.Location = New System.Drawing.Point(698, 1017)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 55
+        Me.Label37.TabIndex = 56
         Me.Label37.Text = "Label37"
         '
         'DataGridViewTextBoxColumn27
@@ -1272,14 +1271,14 @@ Partial Class Form177
         Me.ComboBox6.Location = New System.Drawing.Point(824, 1017)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 56
+        Me.ComboBox6.TabIndex = 57
         '
         'Label13
         '
         Me.Label13.Location = New System.Drawing.Point(8, 1044)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 57
+        Me.Label13.TabIndex = 58
         Me.Label13.Text = "Label13"
         '
         'ListBox7
@@ -1287,28 +1286,28 @@ Partial Class Form177
         Me.ListBox7.Location = New System.Drawing.Point(134, 1044)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 58
+        Me.ListBox7.TabIndex = 59
         '
         'ListBox6
         '
         Me.ListBox6.Location = New System.Drawing.Point(340, 1044)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 59
+        Me.ListBox6.TabIndex = 60
         '
         'ListBox5
         '
         Me.ListBox5.Location = New System.Drawing.Point(546, 1044)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 60
+        Me.ListBox5.TabIndex = 61
         '
         'RadioButton8
         '
         Me.RadioButton8.Location = New System.Drawing.Point(752, 1044)
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton8.TabIndex = 61
+        Me.RadioButton8.TabIndex = 62
         Me.RadioButton8.Text = "RadioButton8"
         '
         'RadioButton7
@@ -1316,7 +1315,7 @@ Partial Class Form177
         Me.RadioButton7.Location = New System.Drawing.Point(8, 1145)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton7.TabIndex = 62
+        Me.RadioButton7.TabIndex = 63
         Me.RadioButton7.Text = "RadioButton7"
         '
         'RadioButton6
@@ -1324,7 +1323,7 @@ Partial Class Form177
         Me.RadioButton6.Location = New System.Drawing.Point(154, 1145)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton6.TabIndex = 63
+        Me.RadioButton6.TabIndex = 64
         Me.RadioButton6.Text = "RadioButton6"
         '
         'Process1
@@ -1376,6 +1375,7 @@ Partial Class Form177
         Me.Controls.Add(Me.GroupBox23)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.ListBox2)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Button52)
         Me.Controls.Add(Me.Button51)

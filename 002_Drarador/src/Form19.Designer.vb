@@ -336,11 +336,11 @@ Partial Class Form19
         'Panel2
         '
         Me.Panel2.Controls.Add(Me.DataGridView1)
-        Me.Panel2.Location = New System.Drawing.Point(8, 33)
+        Me.Panel2.Location = New System.Drawing.Point(8, 145)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(772, 212)
         Me.Panel2.TabIndex = 14
-        Me.Panel2.Visible = False
+        Me.Panel2.Visible = True
         '
         'DataGridView1
         '
@@ -488,7 +488,7 @@ Partial Class Form19
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(850, 59)
+        Me.Label37.Location = New System.Drawing.Point(786, 145)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 16
@@ -496,7 +496,7 @@ Partial Class Form19
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(8, 145)
+        Me.Label38.Location = New System.Drawing.Point(8, 363)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 17
@@ -504,7 +504,7 @@ Partial Class Form19
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(134, 145)
+        Me.Label39.Location = New System.Drawing.Point(134, 363)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 18
@@ -512,7 +512,7 @@ Partial Class Form19
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 145)
+        Me.Label40.Location = New System.Drawing.Point(260, 363)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 19
@@ -520,7 +520,7 @@ Partial Class Form19
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(386, 145)
+        Me.Label41.Location = New System.Drawing.Point(386, 363)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 20
@@ -528,7 +528,7 @@ Partial Class Form19
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(512, 145)
+        Me.Label42.Location = New System.Drawing.Point(512, 363)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 21
@@ -536,7 +536,7 @@ Partial Class Form19
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(638, 145)
+        Me.Label43.Location = New System.Drawing.Point(638, 363)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 22
@@ -544,7 +544,7 @@ Partial Class Form19
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(764, 145)
+        Me.Label44.Location = New System.Drawing.Point(764, 363)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 23
@@ -552,7 +552,7 @@ Partial Class Form19
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(8, 171)
+        Me.Label29.Location = New System.Drawing.Point(8, 389)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 24
@@ -560,7 +560,7 @@ Partial Class Form19
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(134, 171)
+        Me.Label30.Location = New System.Drawing.Point(134, 389)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 25
@@ -568,7 +568,7 @@ Partial Class Form19
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(260, 171)
+        Me.Label31.Location = New System.Drawing.Point(260, 389)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 26
@@ -576,7 +576,7 @@ Partial Class Form19
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(386, 171)
+        Me.Label32.Location = New System.Drawing.Point(386, 389)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 27
@@ -584,7 +584,7 @@ Partial Class Form19
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(512, 171)
+        Me.Label33.Location = New System.Drawing.Point(512, 389)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 28
@@ -592,7 +592,7 @@ Partial Class Form19
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(638, 171)
+        Me.Label34.Location = New System.Drawing.Point(638, 389)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 29
@@ -600,7 +600,7 @@ Partial Class Form19
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(764, 171)
+        Me.Label35.Location = New System.Drawing.Point(764, 389)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 30
@@ -608,7 +608,7 @@ Partial Class Form19
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 197)
+        Me.Label36.Location = New System.Drawing.Point(8, 415)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 31
@@ -616,7 +616,7 @@ Partial Class Form19
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(134, 197)
+        Me.Label28.Location = New System.Drawing.Point(134, 415)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 32
@@ -624,7 +624,7 @@ Partial Class Form19
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(260, 197)
+        Me.Label26.Location = New System.Drawing.Point(260, 415)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 33
@@ -632,7 +632,7 @@ Partial Class Form19
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(386, 197)
+        Me.Label11.Location = New System.Drawing.Point(386, 415)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 34
@@ -640,7 +640,7 @@ Partial Class Form19
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(512, 197)
+        Me.Label12.Location = New System.Drawing.Point(512, 415)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 35
@@ -648,7 +648,7 @@ Partial Class Form19
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(638, 197)
+        Me.Label13.Location = New System.Drawing.Point(638, 415)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 36
@@ -656,7 +656,7 @@ Partial Class Form19
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(764, 197)
+        Me.Label14.Location = New System.Drawing.Point(764, 415)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 37
@@ -664,7 +664,7 @@ Partial Class Form19
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(8, 223)
+        Me.Label15.Location = New System.Drawing.Point(8, 441)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 38
@@ -672,7 +672,7 @@ Partial Class Form19
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(134, 223)
+        Me.Label17.Location = New System.Drawing.Point(134, 441)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 39
@@ -680,7 +680,7 @@ Partial Class Form19
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(260, 223)
+        Me.Label19.Location = New System.Drawing.Point(260, 441)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 40
@@ -688,7 +688,7 @@ Partial Class Form19
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(386, 223)
+        Me.Label20.Location = New System.Drawing.Point(386, 441)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 41
@@ -696,7 +696,7 @@ Partial Class Form19
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(512, 223)
+        Me.Label22.Location = New System.Drawing.Point(512, 441)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 42
@@ -706,7 +706,7 @@ Partial Class Form19
         '
         Me.Panel4.Controls.Add(Me.RadioButton4)
         Me.Panel4.Controls.Add(Me.RadioButton5)
-        Me.Panel4.Location = New System.Drawing.Point(638, 223)
+        Me.Panel4.Location = New System.Drawing.Point(638, 441)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(298, 32)
         Me.Panel4.TabIndex = 43
@@ -718,6 +718,7 @@ Partial Class Form19
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 0
         Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Checked = True
         '
         'RadioButton5
         '
@@ -729,15 +730,16 @@ Partial Class Form19
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(8, 261)
+        Me.RadioButton6.Location = New System.Drawing.Point(8, 479)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 44
         Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Checked = True
         '
         'RadioButton7
         '
-        Me.RadioButton7.Location = New System.Drawing.Point(154, 261)
+        Me.RadioButton7.Location = New System.Drawing.Point(154, 479)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 45
@@ -745,7 +747,7 @@ Partial Class Form19
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(300, 261)
+        Me.CheckBox3.Location = New System.Drawing.Point(300, 479)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 46
@@ -753,14 +755,14 @@ Partial Class Form19
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(446, 261)
+        Me.TextBox2.Location = New System.Drawing.Point(446, 479)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 47
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(602, 261)
+        Me.ComboBox5.Location = New System.Drawing.Point(602, 479)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox5.TabIndex = 48
@@ -805,28 +807,28 @@ Partial Class Form19
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(758, 261)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(758, 479)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 50
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 288)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 506)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 51
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(164, 288)
+        Me.TextBox1.Location = New System.Drawing.Point(164, 506)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 52
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(164, 308)
+        Me.ListBox2.Location = New System.Drawing.Point(164, 526)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 53
@@ -834,7 +836,7 @@ Partial Class Form19
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(320, 288)
+        Me.Button5.Location = New System.Drawing.Point(320, 506)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 54
@@ -842,7 +844,7 @@ Partial Class Form19
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(426, 288)
+        Me.Label8.Location = New System.Drawing.Point(426, 506)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 55
@@ -853,7 +855,7 @@ Partial Class Form19
         Me.Panel5.Controls.Add(Me.RadioButton1)
         Me.Panel5.Controls.Add(Me.RadioButton2)
         Me.Panel5.Controls.Add(Me.RadioButton3)
-        Me.Panel5.Location = New System.Drawing.Point(552, 288)
+        Me.Panel5.Location = New System.Drawing.Point(552, 506)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 58)
         Me.Panel5.TabIndex = 56
@@ -897,8 +899,7 @@ Partial Class Form19
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 362)
-        Me.Controls.Add(Me.Panel2)
+        Me.ClientSize = New System.Drawing.Size(990, 580)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.Label7)
@@ -915,6 +916,7 @@ Partial Class Form19
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.Label39)

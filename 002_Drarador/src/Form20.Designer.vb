@@ -84,9 +84,9 @@ Partial Class Form20
         Me.Label52 = New System.Windows.Forms.Label()
         Me.Label53 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.Label56 = New System.Windows.Forms.Label()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.Label55 = New System.Windows.Forms.Label()
-        Me.Label56 = New System.Windows.Forms.Label()
         Me.Label57 = New System.Windows.Forms.Label()
         Me.Button18 = New System.Windows.Forms.Button()
         Me.Button17 = New System.Windows.Forms.Button()
@@ -118,33 +118,33 @@ Partial Class Form20
         Me.Label11 = New System.Windows.Forms.Label()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label35 = New System.Windows.Forms.Label()
-        Me.Label34 = New System.Windows.Forms.Label()
         Me.Label33 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label37 = New System.Windows.Forms.Label()
-        Me.Label39 = New System.Windows.Forms.Label()
-        Me.Label40 = New System.Windows.Forms.Label()
-        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
         Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
         Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label24 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.Label28 = New System.Windows.Forms.Label()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
-        Me.Label31 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Label39 = New System.Windows.Forms.Label()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
-        Me.Label25 = New System.Windows.Forms.Label()
-        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
-        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label42 = New System.Windows.Forms.Label()
         Me.Label44 = New System.Windows.Forms.Label()
         Me.Label43 = New System.Windows.Forms.Label()
-        Me.Label42 = New System.Windows.Forms.Label()
         Me.Label45 = New System.Windows.Forms.Label()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
@@ -152,8 +152,8 @@ Partial Class Form20
         Me.ListBox6 = New System.Windows.Forms.ListBox()
         Me.ListBox7 = New System.Windows.Forms.ListBox()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
-        Me.Label47 = New System.Windows.Forms.Label()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.Label47 = New System.Windows.Forms.Label()
         Me.Label46 = New System.Windows.Forms.Label()
         Me.Label48 = New System.Windows.Forms.Label()
         Me.GroupBox9 = New System.Windows.Forms.GroupBox()
@@ -270,146 +270,144 @@ Partial Class Form20
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label54)
-        Me.GroupBox11.Controls.Add(Me.Label55)
         Me.GroupBox11.Controls.Add(Me.Label56)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(262, 74)
+        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox11.TabIndex = 6
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
         '
+        'Label56
+        '
+        Me.Label56.Location = New System.Drawing.Point(8, 20)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.TabIndex = 0
+        Me.Label56.Text = "Label56"
+        '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 20)
+        Me.Label54.Location = New System.Drawing.Point(764, 8)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 0
+        Me.Label54.TabIndex = 7
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(134, 20)
+        Me.Label55.Location = New System.Drawing.Point(8, 34)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 1
+        Me.Label55.TabIndex = 8
         Me.Label55.Text = "Label55"
-        '
-        'Label56
-        '
-        Me.Label56.Location = New System.Drawing.Point(8, 46)
-        Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 2
-        Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(764, 8)
+        Me.Label57.Location = New System.Drawing.Point(134, 34)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 7
+        Me.Label57.TabIndex = 9
         Me.Label57.Text = "Label57"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(8, 34)
+        Me.Button18.Location = New System.Drawing.Point(260, 34)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 8
+        Me.Button18.TabIndex = 10
         Me.Button18.Text = "Button18"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(114, 34)
+        Me.Button17.Location = New System.Drawing.Point(366, 34)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 9
+        Me.Button17.TabIndex = 11
         Me.Button17.Text = "Button17"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(220, 34)
+        Me.Label10.Location = New System.Drawing.Point(472, 34)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 10
+        Me.Label10.TabIndex = 12
         Me.Label10.Text = "Label10"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(346, 34)
+        Me.TextBox7.Location = New System.Drawing.Point(598, 34)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 11
+        Me.TextBox7.TabIndex = 13
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(502, 34)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(754, 34)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 12
+        Me.DateTimePicker1.TabIndex = 14
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(658, 34)
+        Me.Label58.Location = New System.Drawing.Point(8, 66)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 13
+        Me.Label58.TabIndex = 15
         Me.Label58.Text = ""
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(784, 34)
+        Me.Label59.Location = New System.Drawing.Point(134, 66)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 14
+        Me.Label59.TabIndex = 16
         Me.Label59.Text = ""
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(8, 66)
+        Me.Label60.Location = New System.Drawing.Point(260, 66)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 15
+        Me.Label60.TabIndex = 17
         Me.Label60.Text = "Label60"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(134, 66)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(386, 66)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 16
+        Me.DateTimePicker2.TabIndex = 18
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(290, 66)
+        Me.TextBox6.Location = New System.Drawing.Point(542, 66)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 17
+        Me.TextBox6.TabIndex = 19
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(446, 66)
+        Me.Button20.Location = New System.Drawing.Point(698, 66)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 18
+        Me.Button20.TabIndex = 20
         Me.Button20.Text = "Button20"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(552, 66)
+        Me.Label61.Location = New System.Drawing.Point(804, 66)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 19
+        Me.Label61.TabIndex = 21
         Me.Label61.Text = "Label61"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(678, 66)
+        Me.PictureBox1.Location = New System.Drawing.Point(8, 98)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 20
+        Me.PictureBox1.TabIndex = 22
         '
         'ContextMenuStrip1
         '
@@ -449,119 +447,98 @@ Partial Class Form20
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(784, 66)
+        Me.Label8.Location = New System.Drawing.Point(114, 98)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 21
+        Me.Label8.TabIndex = 23
         Me.Label8.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 152)
+        Me.Label9.Location = New System.Drawing.Point(240, 98)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 22
+        Me.Label9.TabIndex = 24
         Me.Label9.Text = ""
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(134, 152)
+        Me.Label6.Location = New System.Drawing.Point(366, 98)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 23
+        Me.Label6.TabIndex = 25
         Me.Label6.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 152)
+        Me.Label7.Location = New System.Drawing.Point(492, 98)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 24
+        Me.Label7.TabIndex = 26
         Me.Label7.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 178)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 184)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 25
+        Me.DataGrid1.TabIndex = 27
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(774, 178)
+        Me.TextBox1.Location = New System.Drawing.Point(774, 184)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 26
+        Me.TextBox1.TabIndex = 28
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 384)
+        Me.Label12.Location = New System.Drawing.Point(8, 390)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 27
+        Me.Label12.TabIndex = 29
         Me.Label12.Text = "Label12"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 384)
+        Me.Label11.Location = New System.Drawing.Point(134, 390)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 28
+        Me.Label11.TabIndex = 30
         Me.Label11.Text = "Label11"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(260, 384)
+        Me.TextBox2.Location = New System.Drawing.Point(260, 390)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 29
+        Me.TextBox2.TabIndex = 31
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label35)
-        Me.GroupBox5.Controls.Add(Me.Label34)
         Me.GroupBox5.Controls.Add(Me.Label33)
-        Me.GroupBox5.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(150, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox5.TabIndex = 30
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.TabIndex = 32
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label35
-        '
-        Me.Label35.Location = New System.Drawing.Point(8, 20)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 0
-        Me.Label35.Text = "Label35"
-        '
-        'Label34
-        '
-        Me.Label34.Location = New System.Drawing.Point(134, 20)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 1
-        Me.Label34.Text = "Label34"
-        '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(8, 46)
+        Me.Label33.Location = New System.Drawing.Point(8, 20)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 2
+        Me.Label33.TabIndex = 0
         Me.Label33.Text = "Label33"
         '
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.Label37)
-        Me.GroupBox6.Controls.Add(Me.Label39)
-        Me.GroupBox6.Controls.Add(Me.Label40)
-        Me.GroupBox6.Controls.Add(Me.Label38)
-        Me.GroupBox6.Location = New System.Drawing.Point(544, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(292, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox6.TabIndex = 31
+        Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox6.TabIndex = 33
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
@@ -573,108 +550,128 @@ Partial Class Form20
         Me.Label37.TabIndex = 0
         Me.Label37.Text = "Label37"
         '
-        'Label39
+        'Label21
         '
-        Me.Label39.Location = New System.Drawing.Point(134, 20)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 1
-        Me.Label39.Text = "Label39"
-        '
-        'Label40
-        '
-        Me.Label40.Location = New System.Drawing.Point(8, 46)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 2
-        Me.Label40.Text = "Label40"
-        '
-        'Label38
-        '
-        Me.Label38.Location = New System.Drawing.Point(134, 46)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 3
-        Me.Label38.Text = "Label38"
+        Me.Label21.Location = New System.Drawing.Point(416, 390)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(120, 20)
+        Me.Label21.TabIndex = 34
+        Me.Label21.Text = "Label21"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(416, 384)
+        Me.Label20.Location = New System.Drawing.Point(542, 390)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 32
+        Me.Label20.TabIndex = 35
         Me.Label20.Text = "Label20"
+        '
+        'Label25
+        '
+        Me.Label25.Location = New System.Drawing.Point(668, 390)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(120, 20)
+        Me.Label25.TabIndex = 36
+        Me.Label25.Text = "Label25"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(542, 384)
+        Me.Label23.Location = New System.Drawing.Point(794, 390)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 33
+        Me.Label23.TabIndex = 37
         Me.Label23.Text = "Label23"
+        '
+        'Label24
+        '
+        Me.Label24.Location = New System.Drawing.Point(8, 416)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(120, 20)
+        Me.Label24.TabIndex = 38
+        Me.Label24.Text = "Label24"
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label28)
-        Me.GroupBox3.Location = New System.Drawing.Point(668, 384)
+        Me.GroupBox3.Location = New System.Drawing.Point(134, 416)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox3.TabIndex = 34
+        Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox3.TabIndex = 39
         Me.GroupBox3.Text = "GroupBox3"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 20)
+        Me.Label28.Location = New System.Drawing.Point(340, 416)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 0
+        Me.Label28.TabIndex = 40
         Me.Label28.Text = "Label28"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label31)
         Me.GroupBox4.Controls.Add(Me.Label30)
-        Me.GroupBox4.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox4.Location = New System.Drawing.Point(434, 8)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox4.TabIndex = 35
+        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox4.TabIndex = 41
         Me.GroupBox4.Text = "GroupBox4"
         Me.GroupBox4.Visible = False
         '
-        'Label31
-        '
-        Me.Label31.Location = New System.Drawing.Point(8, 20)
-        Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 0
-        Me.Label31.Text = "Label31"
-        '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(134, 20)
+        Me.Label30.Location = New System.Drawing.Point(8, 20)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 1
+        Me.Label30.TabIndex = 0
         Me.Label30.Text = ""
+        '
+        'Label31
+        '
+        Me.Label31.Location = New System.Drawing.Point(466, 416)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(120, 20)
+        Me.Label31.TabIndex = 42
+        Me.Label31.Text = "Label31"
+        '
+        'Label35
+        '
+        Me.Label35.Location = New System.Drawing.Point(592, 416)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(120, 20)
+        Me.Label35.TabIndex = 43
+        Me.Label35.Text = "Label35"
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(718, 416)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(120, 20)
+        Me.Label34.TabIndex = 44
+        Me.Label34.Text = "Label34"
+        '
+        'Label39
+        '
+        Me.Label39.Location = New System.Drawing.Point(844, 416)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(120, 20)
+        Me.Label39.TabIndex = 45
+        Me.Label39.Text = "Label39"
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(134, 810)
+        Me.ListBox2.Location = New System.Drawing.Point(134, 880)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 36
+        Me.ListBox2.TabIndex = 46
         Me.ListBox2.Visible = False
         '
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.TextBox5)
         Me.GroupBox2.Controls.Add(Me.ListBox1)
-        Me.GroupBox2.Controls.Add(Me.Label25)
-        Me.GroupBox2.Controls.Add(Me.Label24)
-        Me.GroupBox2.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(576, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(342, 175)
-        Me.GroupBox2.TabIndex = 37
+        Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
+        Me.GroupBox2.TabIndex = 47
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
@@ -692,360 +689,347 @@ Partial Class Form20
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
         Me.ListBox1.TabIndex = 1
         '
-        'Label25
+        'Label40
         '
-        Me.Label25.Location = New System.Drawing.Point(214, 46)
-        Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 2
-        Me.Label25.Text = "Label25"
+        Me.Label40.Location = New System.Drawing.Point(8, 482)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(120, 20)
+        Me.Label40.TabIndex = 48
+        Me.Label40.Text = "Label40"
         '
-        'Label24
+        'Label38
         '
-        Me.Label24.Location = New System.Drawing.Point(8, 147)
-        Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 3
-        Me.Label24.Text = "Label24"
+        Me.Label38.Location = New System.Drawing.Point(134, 482)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(120, 20)
+        Me.Label38.TabIndex = 49
+        Me.Label38.Text = "Label38"
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(810, 384)
+        Me.Label41.Location = New System.Drawing.Point(260, 482)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 38
+        Me.Label41.TabIndex = 50
         Me.Label41.Text = "Label41"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label21)
-        Me.GroupBox7.Controls.Add(Me.Label44)
-        Me.GroupBox7.Controls.Add(Me.Label43)
-        Me.GroupBox7.Location = New System.Drawing.Point(624, 8)
+        Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 39
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 51
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
-        'Label21
+        'Label42
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 20)
-        Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 0
-        Me.Label21.Text = "Label21"
+        Me.Label42.Location = New System.Drawing.Point(386, 482)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(120, 20)
+        Me.Label42.TabIndex = 52
+        Me.Label42.Text = "Label42"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(134, 20)
+        Me.Label44.Location = New System.Drawing.Point(512, 482)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 1
+        Me.Label44.TabIndex = 53
         Me.Label44.Text = "Label44"
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(8, 46)
+        Me.Label43.Location = New System.Drawing.Point(638, 482)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 2
+        Me.Label43.TabIndex = 54
         Me.Label43.Text = "Label43"
-        '
-        'Label42
-        '
-        Me.Label42.Location = New System.Drawing.Point(8, 438)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 40
-        Me.Label42.Text = "Label42"
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(134, 438)
+        Me.Label45.Location = New System.Drawing.Point(764, 482)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 41
+        Me.Label45.TabIndex = 55
         Me.Label45.Text = "Label45"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(260, 438)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 508)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 42
+        Me.ListBox3.TabIndex = 56
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(466, 438)
+        Me.ListBox4.Location = New System.Drawing.Point(214, 508)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 43
+        Me.ListBox4.TabIndex = 57
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(672, 438)
+        Me.ListBox5.Location = New System.Drawing.Point(420, 508)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 44
+        Me.ListBox5.TabIndex = 58
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(8, 539)
+        Me.ListBox6.Location = New System.Drawing.Point(626, 508)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 45
+        Me.ListBox6.TabIndex = 59
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(214, 539)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 609)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 46
+        Me.ListBox7.TabIndex = 60
         '
         'GroupBox8
         '
-        Me.GroupBox8.Controls.Add(Me.Label47)
         Me.GroupBox8.Controls.Add(Me.Button2)
-        Me.GroupBox8.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(242, 54)
-        Me.GroupBox8.TabIndex = 47
+        Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox8.TabIndex = 61
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
-        'Label47
-        '
-        Me.Label47.Location = New System.Drawing.Point(8, 20)
-        Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 0
-        Me.Label47.Text = "Label47"
-        '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(134, 20)
+        Me.Button2.Location = New System.Drawing.Point(8, 20)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 1
+        Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
+        '
+        'Label47
+        '
+        Me.Label47.Location = New System.Drawing.Point(214, 609)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Size = New System.Drawing.Size(120, 20)
+        Me.Label47.TabIndex = 62
+        Me.Label47.Text = "Label47"
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(420, 539)
+        Me.Label46.Location = New System.Drawing.Point(340, 609)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 48
+        Me.Label46.TabIndex = 63
         Me.Label46.Text = "Label46"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(546, 539)
+        Me.Label48.Location = New System.Drawing.Point(466, 609)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 49
+        Me.Label48.TabIndex = 64
         Me.Label48.Text = "Label48"
         '
         'GroupBox9
         '
-        Me.GroupBox9.Controls.Add(Me.Label49)
-        Me.GroupBox9.Location = New System.Drawing.Point(256, 8)
+        Me.GroupBox9.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox9.TabIndex = 50
+        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.TabIndex = 65
         Me.GroupBox9.Text = "GroupBox9"
         Me.GroupBox9.Visible = False
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(8, 20)
+        Me.Label49.Location = New System.Drawing.Point(592, 609)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 0
+        Me.Label49.TabIndex = 66
         Me.Label49.Text = "Label49"
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(672, 539)
+        Me.Label50.Location = New System.Drawing.Point(718, 609)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 51
+        Me.Label50.TabIndex = 67
         Me.Label50.Text = "Label50"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(798, 539)
+        Me.Label51.Location = New System.Drawing.Point(844, 609)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 52
+        Me.Label51.TabIndex = 68
         Me.Label51.Text = "Label51"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(8, 640)
+        Me.Button1.Location = New System.Drawing.Point(8, 710)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 53
+        Me.Button1.TabIndex = 69
         Me.Button1.Text = "Button1"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(114, 640)
+        Me.Button3.Location = New System.Drawing.Point(114, 710)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 54
+        Me.Button3.TabIndex = 70
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(220, 640)
+        Me.Button4.Location = New System.Drawing.Point(220, 710)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 55
+        Me.Button4.TabIndex = 71
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(326, 640)
+        Me.Button5.Location = New System.Drawing.Point(326, 710)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 56
+        Me.Button5.TabIndex = 72
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(432, 640)
+        Me.Button6.Location = New System.Drawing.Point(432, 710)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 57
+        Me.Button6.TabIndex = 73
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(538, 640)
+        Me.Button7.Location = New System.Drawing.Point(538, 710)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 58
+        Me.Button7.TabIndex = 74
         Me.Button7.Text = "Button7"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(644, 640)
+        Me.Button8.Location = New System.Drawing.Point(644, 710)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 59
+        Me.Button8.TabIndex = 75
         Me.Button8.Text = "Button8"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(750, 640)
+        Me.Button9.Location = New System.Drawing.Point(750, 710)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 60
+        Me.Button9.TabIndex = 76
         Me.Button9.Text = "Button9"
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(856, 640)
+        Me.Button10.Location = New System.Drawing.Point(856, 710)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
-        Me.Button10.TabIndex = 61
+        Me.Button10.TabIndex = 77
         Me.Button10.Text = "Button10"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(8, 672)
+        Me.Button11.Location = New System.Drawing.Point(8, 742)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 62
+        Me.Button11.TabIndex = 78
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(114, 672)
+        Me.Button12.Location = New System.Drawing.Point(114, 742)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 63
+        Me.Button12.TabIndex = 79
         Me.Button12.Text = "Button12"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(220, 672)
+        Me.Button13.Location = New System.Drawing.Point(220, 742)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 64
+        Me.Button13.TabIndex = 80
         Me.Button13.Text = "Button13"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(326, 672)
+        Me.Button14.Location = New System.Drawing.Point(326, 742)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 65
+        Me.Button14.TabIndex = 81
         Me.Button14.Text = "Button14"
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(432, 672)
+        Me.Button15.Location = New System.Drawing.Point(432, 742)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
-        Me.Button15.TabIndex = 66
+        Me.Button15.TabIndex = 82
         Me.Button15.Text = "Button15"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(538, 672)
+        Me.Button16.Location = New System.Drawing.Point(538, 742)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 67
+        Me.Button16.TabIndex = 83
         Me.Button16.Text = "Button16"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(644, 672)
+        Me.ProgressBar1.Location = New System.Drawing.Point(644, 742)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 68
+        Me.ProgressBar1.TabIndex = 84
         '
         'GroupBox10
         '
-        Me.GroupBox10.Location = New System.Drawing.Point(398, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(542, 8)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox10.TabIndex = 69
+        Me.GroupBox10.TabIndex = 85
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(800, 672)
+        Me.Label77.Location = New System.Drawing.Point(800, 742)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
-        Me.Label77.TabIndex = 70
+        Me.Label77.TabIndex = 86
         Me.Label77.Text = "Label77"
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(8, 704)
+        Me.Label75.Location = New System.Drawing.Point(8, 774)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
-        Me.Label75.TabIndex = 71
+        Me.Label75.TabIndex = 87
         Me.Label75.Text = "Label75"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(134, 704)
+        Me.Button19.Location = New System.Drawing.Point(134, 774)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
-        Me.Button19.TabIndex = 72
+        Me.Button19.TabIndex = 88
         Me.Button19.Text = "Button19"
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(240, 704)
+        Me.Label76.Location = New System.Drawing.Point(240, 774)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
-        Me.Label76.TabIndex = 73
+        Me.Label76.TabIndex = 89
         Me.Label76.Text = "Label76"
         '
         'MainMenu1
@@ -1089,112 +1073,112 @@ Partial Class Form20
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(366, 704)
+        Me.PictureBox2.Location = New System.Drawing.Point(366, 774)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 74
+        Me.PictureBox2.TabIndex = 90
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(472, 704)
+        Me.Label22.Location = New System.Drawing.Point(472, 774)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 75
+        Me.Label22.TabIndex = 91
         Me.Label22.Text = "Label22"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(598, 704)
+        Me.Label26.Location = New System.Drawing.Point(598, 774)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 76
+        Me.Label26.TabIndex = 92
         Me.Label26.Text = "Label26"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(724, 704)
+        Me.Label29.Location = New System.Drawing.Point(724, 774)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 77
+        Me.Label29.TabIndex = 93
         Me.Label29.Text = "Label29"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(850, 704)
+        Me.Label32.Location = New System.Drawing.Point(850, 774)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 78
+        Me.Label32.TabIndex = 94
         Me.Label32.Text = "Label32"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 790)
+        Me.Label36.Location = New System.Drawing.Point(8, 860)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 79
+        Me.Label36.TabIndex = 95
         Me.Label36.Text = "Label36"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 790)
+        Me.TextBox4.Location = New System.Drawing.Point(134, 860)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 80
+        Me.TextBox4.TabIndex = 96
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(290, 790)
+        Me.Label15.Location = New System.Drawing.Point(290, 860)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 81
+        Me.Label15.TabIndex = 97
         Me.Label15.Text = "Label15"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(416, 790)
+        Me.Label16.Location = New System.Drawing.Point(416, 860)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 82
+        Me.Label16.TabIndex = 98
         Me.Label16.Text = "Label16"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(542, 790)
+        Me.Label17.Location = New System.Drawing.Point(542, 860)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 83
+        Me.Label17.TabIndex = 99
         Me.Label17.Text = "Label17"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(668, 790)
+        Me.Label18.Location = New System.Drawing.Point(668, 860)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 84
+        Me.Label18.TabIndex = 100
         Me.Label18.Text = "Label18"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(794, 790)
+        Me.Label19.Location = New System.Drawing.Point(794, 860)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 85
+        Me.Label19.TabIndex = 101
         Me.Label19.Text = "Label19"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(8, 816)
+        Me.Label13.Location = New System.Drawing.Point(8, 886)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 86
+        Me.Label13.TabIndex = 102
         Me.Label13.Text = "Label13"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(134, 816)
+        Me.Label14.Location = New System.Drawing.Point(134, 886)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 87
+        Me.Label14.TabIndex = 103
         Me.Label14.Text = "Label14"
         '
         'ToolTip1
@@ -1222,6 +1206,8 @@ Partial Class Form20
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
+        Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label55)
         Me.Controls.Add(Me.Label57)
         Me.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.Button17)
@@ -1245,19 +1231,33 @@ Partial Class Form20
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.Label25)
         Me.Controls.Add(Me.Label23)
+        Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.Label28)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Label35)
+        Me.Controls.Add(Me.Label34)
+        Me.Controls.Add(Me.Label39)
+        Me.Controls.Add(Me.Label40)
+        Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.Label41)
         Me.Controls.Add(Me.Label42)
+        Me.Controls.Add(Me.Label44)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
+        Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.Label48)
+        Me.Controls.Add(Me.Label49)
         Me.Controls.Add(Me.Label50)
         Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Button1)

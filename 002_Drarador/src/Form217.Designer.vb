@@ -148,7 +148,6 @@ Partial Class Form217
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.Column53 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Column54 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -198,6 +197,7 @@ Partial Class Form217
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.Label21 = New System.Windows.Forms.Label()
@@ -724,10 +724,9 @@ Partial Class Form217
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(464, 58)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
         Me.Panel3.TabIndex = 19
         Me.Panel3.Visible = False
         '
@@ -745,14 +744,6 @@ Partial Class Form217
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 38)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
         '
         'DataGridView2
         '
@@ -1033,195 +1024,203 @@ Partial Class Form217
         Me.Label74.TabIndex = 30
         Me.Label74.Text = "Label74"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(260, 566)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 31
+        Me.Button1.Text = "Button1"
+        '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 566)
+        Me.Label40.Location = New System.Drawing.Point(366, 566)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 31
+        Me.Label40.TabIndex = 32
         Me.Label40.Text = "Label40"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(386, 566)
+        Me.TextBox5.Location = New System.Drawing.Point(492, 566)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 32
+        Me.TextBox5.TabIndex = 33
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(542, 566)
+        Me.Label21.Location = New System.Drawing.Point(648, 566)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 33
+        Me.Label21.TabIndex = 34
         Me.Label21.Text = "Label21"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(668, 566)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(774, 566)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 34
+        Me.DateTimePicker2.TabIndex = 35
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(824, 566)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 598)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 35
+        Me.ComboBox2.TabIndex = 36
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 593)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(164, 598)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 36
+        Me.DateTimePicker1.TabIndex = 37
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(164, 593)
+        Me.Label8.Location = New System.Drawing.Point(320, 598)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 37
+        Me.Label8.TabIndex = 38
         Me.Label8.Text = "Label8"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(290, 593)
+        Me.Label6.Location = New System.Drawing.Point(446, 598)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 38
+        Me.Label6.TabIndex = 39
         Me.Label6.Text = "Label6"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(416, 593)
+        Me.TextBox3.Location = New System.Drawing.Point(572, 598)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 39
+        Me.TextBox3.TabIndex = 40
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(572, 593)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(728, 598)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 40
+        Me.DomainUpDown1.TabIndex = 41
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(698, 593)
+        Me.Label207.Location = New System.Drawing.Point(854, 598)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 41
+        Me.Label207.TabIndex = 42
         Me.Label207.Text = "Label207"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(824, 593)
+        Me.TextBox7.Location = New System.Drawing.Point(8, 625)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 42
+        Me.TextBox7.TabIndex = 43
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 619)
+        Me.Label27.Location = New System.Drawing.Point(164, 625)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 43
+        Me.Label27.TabIndex = 44
         Me.Label27.Text = "Label27"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(134, 619)
+        Me.Label5.Location = New System.Drawing.Point(290, 625)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 44
+        Me.Label5.TabIndex = 45
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(260, 619)
+        Me.TextBox2.Location = New System.Drawing.Point(416, 625)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 45
+        Me.TextBox2.TabIndex = 46
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(416, 619)
+        Me.Label4.Location = New System.Drawing.Point(572, 625)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 46
+        Me.Label4.TabIndex = 47
         Me.Label4.Text = "Label4"
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(260, 639)
+        Me.ListBox2.Location = New System.Drawing.Point(416, 645)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 47
+        Me.ListBox2.TabIndex = 48
         Me.ListBox2.Visible = False
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(542, 619)
+        Me.Label1.Location = New System.Drawing.Point(698, 625)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 48
+        Me.Label1.TabIndex = 49
         Me.Label1.Text = "Label1"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(668, 619)
+        Me.ComboBox19.Location = New System.Drawing.Point(824, 625)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 49
+        Me.ComboBox19.TabIndex = 50
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(824, 619)
+        Me.Label55.Location = New System.Drawing.Point(8, 652)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 50
+        Me.Label55.TabIndex = 51
         Me.Label55.Text = "Label55"
         '
         'ComboBox10
         '
-        Me.ComboBox10.Location = New System.Drawing.Point(8, 646)
+        Me.ComboBox10.Location = New System.Drawing.Point(134, 652)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox10.TabIndex = 51
+        Me.ComboBox10.TabIndex = 52
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(164, 646)
+        Me.Label37.Location = New System.Drawing.Point(290, 652)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 52
+        Me.Label37.TabIndex = 53
         Me.Label37.Text = "Label37"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(290, 646)
+        Me.Label3.Location = New System.Drawing.Point(416, 652)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 53
+        Me.Label3.TabIndex = 54
         Me.Label3.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(416, 646)
+        Me.Label7.Location = New System.Drawing.Point(542, 652)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 54
+        Me.Label7.TabIndex = 55
         Me.Label7.Text = "Label7"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(542, 646)
+        Me.PictureBox1.Location = New System.Drawing.Point(668, 652)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 55
+        Me.PictureBox1.TabIndex = 56
         '
         'ContextMenuStrip1
         '
@@ -1261,47 +1260,47 @@ Partial Class Form217
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(648, 646)
+        Me.ListBox7.Location = New System.Drawing.Point(774, 652)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 56
+        Me.ListBox7.TabIndex = 57
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(8, 747)
+        Me.ListBox6.Location = New System.Drawing.Point(8, 753)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 57
+        Me.ListBox6.TabIndex = 58
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(214, 747)
+        Me.ListBox5.Location = New System.Drawing.Point(214, 753)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 58
+        Me.ListBox5.TabIndex = 59
         '
         'RadioButton8
         '
-        Me.RadioButton8.Location = New System.Drawing.Point(420, 747)
+        Me.RadioButton8.Location = New System.Drawing.Point(420, 753)
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton8.TabIndex = 59
+        Me.RadioButton8.TabIndex = 60
         Me.RadioButton8.Text = "RadioButton8"
         '
         'RadioButton7
         '
-        Me.RadioButton7.Location = New System.Drawing.Point(566, 747)
+        Me.RadioButton7.Location = New System.Drawing.Point(566, 753)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton7.TabIndex = 60
+        Me.RadioButton7.TabIndex = 61
         Me.RadioButton7.Text = "RadioButton7"
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(712, 747)
+        Me.RadioButton6.Location = New System.Drawing.Point(712, 753)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton6.TabIndex = 61
+        Me.RadioButton6.TabIndex = 62
         Me.RadioButton6.Text = "RadioButton6"
         '
         'Process2
@@ -1380,6 +1379,7 @@ Partial Class Form217
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label74)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.TextBox5)
         Me.Controls.Add(Me.Label21)

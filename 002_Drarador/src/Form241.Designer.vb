@@ -21,7 +21,6 @@ Partial Class Form241
         Me.ComboBox6 = New System.Windows.Forms.ComboBox()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.Column54 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -149,6 +148,7 @@ Partial Class Form241
         Me.TextBox17 = New System.Windows.Forms.TextBox()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.GroupBox23 = New System.Windows.Forms.GroupBox()
         Me.GroupBox22 = New System.Windows.Forms.GroupBox()
         Me.ListView2 = New System.Windows.Forms.ListView()
@@ -282,11 +282,10 @@ Partial Class Form241
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Controls.Add(Me.Button2)
         Me.Panel3.Location = New System.Drawing.Point(8, 58)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
         Me.Panel3.TabIndex = 12
         Me.Panel3.Visible = False
         '
@@ -297,20 +296,12 @@ Partial Class Form241
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
         Me.TextBox10.TabIndex = 0
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(162, 6)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
-        '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(6, 38)
+        Me.Button2.Location = New System.Drawing.Point(162, 6)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 2
+        Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
         '
         'DataGridView2
@@ -1031,12 +1022,20 @@ Partial Class Form241
         '
         Me.MenuItem2.Text = "MenuItem2"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(320, 805)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 48
+        Me.Button1.Text = "Button1"
+        '
         'GroupBox23
         '
         Me.GroupBox23.Location = New System.Drawing.Point(488, 58)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox23.TabIndex = 48
+        Me.GroupBox23.TabIndex = 49
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -1045,7 +1044,7 @@ Partial Class Form241
         Me.GroupBox22.Location = New System.Drawing.Point(694, 58)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox22.TabIndex = 49
+        Me.GroupBox22.TabIndex = 50
         Me.GroupBox22.Text = "GroupBox22"
         Me.GroupBox22.Visible = False
         '
@@ -1053,10 +1052,10 @@ Partial Class Form241
         '
         Me.ListView2.FullRowSelect = True
         Me.ListView2.HideSelection = False
-        Me.ListView2.Location = New System.Drawing.Point(320, 805)
+        Me.ListView2.Location = New System.Drawing.Point(426, 805)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 50
+        Me.ListView2.TabIndex = 51
         '
         'ListView3
         '
@@ -1065,106 +1064,106 @@ Partial Class Form241
         Me.ListView3.Location = New System.Drawing.Point(8, 58)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
-        Me.ListView3.TabIndex = 51
+        Me.ListView3.TabIndex = 52
         Me.ListView3.Visible = False
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(776, 805)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 961)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 52
+        Me.TextBox4.TabIndex = 53
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 961)
+        Me.ComboBox2.Location = New System.Drawing.Point(164, 961)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 53
+        Me.ComboBox2.TabIndex = 54
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(164, 961)
+        Me.TextBox7.Location = New System.Drawing.Point(320, 961)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 54
+        Me.TextBox7.TabIndex = 55
         '
         'ListBox2
         '
         Me.ListBox2.Location = New System.Drawing.Point(320, 539)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 55
+        Me.ListBox2.TabIndex = 56
         Me.ListBox2.Visible = False
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(320, 961)
+        Me.Label48.Location = New System.Drawing.Point(476, 961)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 56
+        Me.Label48.TabIndex = 57
         Me.Label48.Text = ""
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(446, 961)
+        Me.Label216.Location = New System.Drawing.Point(602, 961)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(120, 20)
-        Me.Label216.TabIndex = 57
+        Me.Label216.TabIndex = 58
         Me.Label216.Text = ""
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(572, 961)
+        Me.ComboBox5.Location = New System.Drawing.Point(728, 961)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 58
+        Me.ComboBox5.TabIndex = 59
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(728, 961)
+        Me.Label35.Location = New System.Drawing.Point(8, 988)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 59
+        Me.Label35.TabIndex = 60
         Me.Label35.Text = ""
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(854, 961)
+        Me.Label40.Location = New System.Drawing.Point(134, 988)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 60
+        Me.Label40.TabIndex = 61
         Me.Label40.Text = "Label40"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(8, 988)
+        Me.TextBox3.Location = New System.Drawing.Point(260, 988)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 61
+        Me.TextBox3.TabIndex = 62
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(164, 988)
+        Me.Label47.Location = New System.Drawing.Point(416, 988)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 62
+        Me.Label47.TabIndex = 63
         Me.Label47.Text = ""
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(290, 988)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(542, 988)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 63
+        Me.DomainUpDown1.TabIndex = 64
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(416, 988)
+        Me.Button4.Location = New System.Drawing.Point(668, 988)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 64
+        Me.Button4.TabIndex = 65
         Me.Button4.Text = "Button4"
         '
         'MenuItem20
@@ -1176,10 +1175,10 @@ Partial Class Form241
         Me.Panel4.Controls.Add(Me.RadioButton8)
         Me.Panel4.Controls.Add(Me.RadioButton7)
         Me.Panel4.Controls.Add(Me.RadioButton6)
-        Me.Panel4.Location = New System.Drawing.Point(522, 988)
+        Me.Panel4.Location = New System.Drawing.Point(8, 1020)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(298, 58)
-        Me.Panel4.TabIndex = 65
+        Me.Panel4.TabIndex = 66
         '
         'RadioButton8
         '
@@ -1281,6 +1280,7 @@ Partial Class Form241
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.TextBox17)
         Me.Controls.Add(Me.TextBox8)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.ListView2)
         Me.Controls.Add(Me.TextBox4)
         Me.Controls.Add(Me.ComboBox2)

@@ -326,7 +326,6 @@ Partial Class Form251
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn43 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn44 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -354,6 +353,7 @@ Partial Class Form251
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.Label32 = New System.Windows.Forms.Label()
         Me.ComboBox15 = New System.Windows.Forms.ComboBox()
@@ -2285,10 +2285,9 @@ Partial Class Form251
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(8, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
         Me.Panel3.TabIndex = 115
         Me.Panel3.Visible = False
         '
@@ -2306,14 +2305,6 @@ Partial Class Form251
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 38)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
         '
         'DataGridView2
         '
@@ -2484,66 +2475,74 @@ Partial Class Form251
         Me.Label74.TabIndex = 126
         Me.Label74.Text = "Label74"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(260, 1466)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 127
+        Me.Button1.Text = "Button1"
+        '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 1466)
+        Me.Label40.Location = New System.Drawing.Point(366, 1466)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 127
+        Me.Label40.TabIndex = 128
         Me.Label40.Text = "Label40"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(386, 1466)
+        Me.Label32.Location = New System.Drawing.Point(492, 1466)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 128
+        Me.Label32.TabIndex = 129
         Me.Label32.Text = "Label32"
         '
         'ComboBox15
         '
-        Me.ComboBox15.Location = New System.Drawing.Point(512, 1466)
+        Me.ComboBox15.Location = New System.Drawing.Point(618, 1466)
         Me.ComboBox15.Name = "ComboBox15"
         Me.ComboBox15.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox15.TabIndex = 129
+        Me.ComboBox15.TabIndex = 130
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(668, 1466)
+        Me.Label15.Location = New System.Drawing.Point(774, 1466)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 130
+        Me.Label15.TabIndex = 131
         Me.Label15.Text = "Label15"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(794, 1466)
+        Me.Label94.Location = New System.Drawing.Point(8, 1498)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 131
+        Me.Label94.TabIndex = 132
         Me.Label94.Text = "Label94"
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(8, 1493)
+        Me.TextBox28.Location = New System.Drawing.Point(134, 1498)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox28.TabIndex = 132
+        Me.TextBox28.TabIndex = 133
         '
         'ComboBox21
         '
         Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات", "مبيعات ضريبية الى منشأة", "مبيعات ضريبية الى فرد"})
-        Me.ComboBox21.Location = New System.Drawing.Point(164, 1493)
+        Me.ComboBox21.Location = New System.Drawing.Point(290, 1498)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox21.TabIndex = 133
+        Me.ComboBox21.TabIndex = 134
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(320, 1493)
+        Me.Label16.Location = New System.Drawing.Point(446, 1498)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 134
+        Me.Label16.TabIndex = 135
         Me.Label16.Text = "Label16"
         '
         'Column37
@@ -2598,62 +2597,62 @@ Partial Class Form251
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(446, 1493)
+        Me.TextBox30.Location = New System.Drawing.Point(572, 1498)
         Me.TextBox30.Name = "TextBox30"
         Me.TextBox30.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox30.TabIndex = 135
+        Me.TextBox30.TabIndex = 136
         '
         'TextBox37
         '
-        Me.TextBox37.Location = New System.Drawing.Point(602, 1493)
+        Me.TextBox37.Location = New System.Drawing.Point(728, 1498)
         Me.TextBox37.Name = "TextBox37"
         Me.TextBox37.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox37.TabIndex = 136
+        Me.TextBox37.TabIndex = 137
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(758, 1493)
+        Me.Label95.Location = New System.Drawing.Point(8, 1525)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 137
+        Me.Label95.TabIndex = 138
         Me.Label95.Text = ""
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(8, 1520)
+        Me.TextBox38.Location = New System.Drawing.Point(134, 1525)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox38.TabIndex = 138
+        Me.TextBox38.TabIndex = 139
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(164, 1520)
+        Me.Label96.Location = New System.Drawing.Point(290, 1525)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
-        Me.Label96.TabIndex = 139
+        Me.Label96.TabIndex = 140
         Me.Label96.Text = ""
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(290, 1520)
+        Me.TextBox39.Location = New System.Drawing.Point(416, 1525)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox39.TabIndex = 140
+        Me.TextBox39.TabIndex = 141
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(446, 1520)
+        Me.Label98.Location = New System.Drawing.Point(572, 1525)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 141
+        Me.Label98.TabIndex = 142
         Me.Label98.Text = ""
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(572, 1520)
+        Me.Label100.Location = New System.Drawing.Point(698, 1525)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
-        Me.Label100.TabIndex = 142
+        Me.Label100.TabIndex = 143
         Me.Label100.Text = ""
         '
         'DataGridViewTextBoxColumn48
@@ -2663,258 +2662,258 @@ Partial Class Form251
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(698, 1520)
+        Me.PictureBox3.Location = New System.Drawing.Point(824, 1525)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox3.TabIndex = 143
+        Me.PictureBox3.TabIndex = 144
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(804, 1520)
+        Me.Button14.Location = New System.Drawing.Point(8, 1611)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 144
+        Me.Button14.TabIndex = 145
         Me.Button14.Text = "Button14"
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(8, 1606)
+        Me.PictureBox4.Location = New System.Drawing.Point(114, 1611)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox4.TabIndex = 145
+        Me.PictureBox4.TabIndex = 146
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(114, 1606)
+        Me.PictureBox5.Location = New System.Drawing.Point(220, 1611)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox5.TabIndex = 146
+        Me.PictureBox5.TabIndex = 147
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(220, 1606)
+        Me.Button16.Location = New System.Drawing.Point(326, 1611)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 147
+        Me.Button16.TabIndex = 148
         Me.Button16.Text = "Button16"
         '
         'PictureBox6
         '
-        Me.PictureBox6.Location = New System.Drawing.Point(326, 1606)
+        Me.PictureBox6.Location = New System.Drawing.Point(432, 1611)
         Me.PictureBox6.Name = "PictureBox6"
         Me.PictureBox6.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox6.TabIndex = 148
+        Me.PictureBox6.TabIndex = 149
         '
         'Label107
         '
-        Me.Label107.Location = New System.Drawing.Point(432, 1606)
+        Me.Label107.Location = New System.Drawing.Point(538, 1611)
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
-        Me.Label107.TabIndex = 149
+        Me.Label107.TabIndex = 150
         Me.Label107.Text = "Label107"
         '
         'Label106
         '
-        Me.Label106.Location = New System.Drawing.Point(558, 1606)
+        Me.Label106.Location = New System.Drawing.Point(664, 1611)
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
-        Me.Label106.TabIndex = 150
+        Me.Label106.TabIndex = 151
         Me.Label106.Text = "Label106"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(684, 1606)
+        Me.Label26.Location = New System.Drawing.Point(790, 1611)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 151
+        Me.Label26.TabIndex = 152
         Me.Label26.Text = ""
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(810, 1606)
+        Me.Label104.Location = New System.Drawing.Point(8, 1697)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
-        Me.Label104.TabIndex = 152
+        Me.Label104.TabIndex = 153
         Me.Label104.Text = "Label104"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(8, 1692)
+        Me.TextBox40.Location = New System.Drawing.Point(134, 1697)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 153
+        Me.TextBox40.TabIndex = 154
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(164, 1692)
+        Me.TextBox41.Location = New System.Drawing.Point(290, 1697)
         Me.TextBox41.Name = "TextBox41"
         Me.TextBox41.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox41.TabIndex = 154
+        Me.TextBox41.TabIndex = 155
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(320, 1692)
+        Me.TextBox6.Location = New System.Drawing.Point(446, 1697)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 155
+        Me.TextBox6.TabIndex = 156
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(476, 1692)
+        Me.ListBox1.Location = New System.Drawing.Point(602, 1697)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 156
+        Me.ListBox1.TabIndex = 157
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(682, 1692)
+        Me.TextBox42.Location = New System.Drawing.Point(808, 1697)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox42.TabIndex = 157
+        Me.TextBox42.TabIndex = 158
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(838, 1692)
+        Me.PictureBox7.Location = New System.Drawing.Point(8, 1798)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 158
+        Me.PictureBox7.TabIndex = 159
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 1793)
+        Me.Label17.Location = New System.Drawing.Point(114, 1798)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 159
+        Me.Label17.TabIndex = 160
         Me.Label17.Text = "Label17"
         '
         'TextBox44
         '
-        Me.TextBox44.Location = New System.Drawing.Point(134, 1793)
+        Me.TextBox44.Location = New System.Drawing.Point(240, 1798)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox44.TabIndex = 160
+        Me.TextBox44.TabIndex = 161
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 1793)
+        Me.Label14.Location = New System.Drawing.Point(396, 1798)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 161
+        Me.Label14.TabIndex = 162
         Me.Label14.Text = "Label14"
         '
         'TextBox43
         '
-        Me.TextBox43.Location = New System.Drawing.Point(416, 1793)
+        Me.TextBox43.Location = New System.Drawing.Point(522, 1798)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox43.TabIndex = 162
+        Me.TextBox43.TabIndex = 163
         '
         'ButtonX2
         '
-        Me.ButtonX2.Location = New System.Drawing.Point(572, 1793)
+        Me.ButtonX2.Location = New System.Drawing.Point(678, 1798)
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX2.TabIndex = 163
+        Me.ButtonX2.TabIndex = 164
         Me.ButtonX2.Text = "ButtonX2"
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(678, 1793)
+        Me.PictureBox9.Location = New System.Drawing.Point(784, 1798)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 164
+        Me.PictureBox9.TabIndex = 165
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(784, 1793)
+        Me.TextBox45.Location = New System.Drawing.Point(8, 1884)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox45.TabIndex = 165
+        Me.TextBox45.TabIndex = 166
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(8, 1879)
+        Me.PictureBox8.Location = New System.Drawing.Point(164, 1884)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 166
+        Me.PictureBox8.TabIndex = 167
         '
         'Label108
         '
-        Me.Label108.Location = New System.Drawing.Point(114, 1879)
+        Me.Label108.Location = New System.Drawing.Point(270, 1884)
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(120, 20)
-        Me.Label108.TabIndex = 167
+        Me.Label108.TabIndex = 168
         Me.Label108.Text = ""
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(240, 1879)
+        Me.Label61.Location = New System.Drawing.Point(396, 1884)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 168
+        Me.Label61.TabIndex = 169
         Me.Label61.Text = ""
         '
         'Label105
         '
-        Me.Label105.Location = New System.Drawing.Point(366, 1879)
+        Me.Label105.Location = New System.Drawing.Point(522, 1884)
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
-        Me.Label105.TabIndex = 169
+        Me.Label105.TabIndex = 170
         Me.Label105.Text = "Label105"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(492, 1879)
+        Me.Label34.Location = New System.Drawing.Point(648, 1884)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 170
+        Me.Label34.TabIndex = 171
         Me.Label34.Text = ""
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(618, 1879)
+        Me.Label47.Location = New System.Drawing.Point(774, 1884)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 171
+        Me.Label47.TabIndex = 172
         Me.Label47.Text = "Label47"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(744, 1879)
+        Me.Label23.Location = New System.Drawing.Point(8, 1970)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 172
+        Me.Label23.TabIndex = 173
         Me.Label23.Text = "Label23"
         '
         'TextBox46
         '
-        Me.TextBox46.Location = New System.Drawing.Point(8, 1965)
+        Me.TextBox46.Location = New System.Drawing.Point(134, 1970)
         Me.TextBox46.Name = "TextBox46"
         Me.TextBox46.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox46.TabIndex = 173
+        Me.TextBox46.TabIndex = 174
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(164, 1965)
+        Me.Label33.Location = New System.Drawing.Point(290, 1970)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 174
+        Me.Label33.TabIndex = 175
         Me.Label33.Text = "Label33"
         '
         'Label109
         '
-        Me.Label109.Location = New System.Drawing.Point(290, 1965)
+        Me.Label109.Location = New System.Drawing.Point(416, 1970)
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
-        Me.Label109.TabIndex = 175
+        Me.Label109.TabIndex = 176
         Me.Label109.Text = "Label109"
         '
         'ComboBox22
         '
-        Me.ComboBox22.Location = New System.Drawing.Point(416, 1965)
+        Me.ComboBox22.Location = New System.Drawing.Point(542, 1970)
         Me.ComboBox22.Name = "ComboBox22"
         Me.ComboBox22.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox22.TabIndex = 176
+        Me.ComboBox22.TabIndex = 177
         '
         'GroupPanel1
         '
@@ -2922,7 +2921,7 @@ Partial Class Form251
         Me.GroupPanel1.Location = New System.Drawing.Point(282, 83)
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
-        Me.GroupPanel1.TabIndex = 177
+        Me.GroupPanel1.TabIndex = 178
         Me.GroupPanel1.Text = "GroupPanel1"
         Me.GroupPanel1.Visible = False
         '
@@ -2936,75 +2935,75 @@ Partial Class Form251
         '
         'ComboBox23
         '
-        Me.ComboBox23.Location = New System.Drawing.Point(572, 1965)
+        Me.ComboBox23.Location = New System.Drawing.Point(698, 1970)
         Me.ComboBox23.Name = "ComboBox23"
         Me.ComboBox23.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox23.TabIndex = 178
+        Me.ComboBox23.TabIndex = 179
         '
         'TextBox47
         '
-        Me.TextBox47.Location = New System.Drawing.Point(728, 1965)
+        Me.TextBox47.Location = New System.Drawing.Point(8, 1997)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox47.TabIndex = 179
+        Me.TextBox47.TabIndex = 180
         '
         'Label110
         '
-        Me.Label110.Location = New System.Drawing.Point(8, 1992)
+        Me.Label110.Location = New System.Drawing.Point(164, 1997)
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
-        Me.Label110.TabIndex = 180
+        Me.Label110.TabIndex = 181
         Me.Label110.Text = "Label110"
         '
         'TextBox48
         '
-        Me.TextBox48.Location = New System.Drawing.Point(134, 1992)
+        Me.TextBox48.Location = New System.Drawing.Point(290, 1997)
         Me.TextBox48.Name = "TextBox48"
         Me.TextBox48.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox48.TabIndex = 181
+        Me.TextBox48.TabIndex = 182
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(290, 1992)
+        Me.ListBox6.Location = New System.Drawing.Point(446, 1997)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 182
+        Me.ListBox6.TabIndex = 183
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(496, 1992)
+        Me.ListBox5.Location = New System.Drawing.Point(652, 1997)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 183
+        Me.ListBox5.TabIndex = 184
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(702, 1992)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 2098)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 184
+        Me.ListBox7.TabIndex = 185
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 2093)
+        Me.Label12.Location = New System.Drawing.Point(214, 2098)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 185
+        Me.Label12.TabIndex = 186
         Me.Label12.Text = ""
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(134, 2093)
+        Me.ComboBox6.Location = New System.Drawing.Point(340, 2098)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 186
+        Me.ComboBox6.TabIndex = 187
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(290, 2093)
+        Me.Label13.Location = New System.Drawing.Point(496, 2098)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 187
+        Me.Label13.TabIndex = 188
         Me.Label13.Text = "Label13"
         '
         'Panel1
@@ -3012,7 +3011,7 @@ Partial Class Form251
         Me.Panel1.Location = New System.Drawing.Point(400, 83)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 188
+        Me.Panel1.TabIndex = 189
         Me.Panel1.Visible = False
         '
         'DataGridView1
@@ -3020,10 +3019,10 @@ Partial Class Form251
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column11, Me.Column18, Me.Column10, Me.Column4, Me.Column19, Me.Column8, Me.Column7, Me.Column1, Me.Column29, Me.Column55, Me.Column2, Me.Column27, Me.Column28, Me.Column60, Me.Column62, Me.Column68, Me.Column69, Me.Column63, Me.Column64, Me.Column65, Me.Column66, Me.Column67, Me.Column44, Me.Column15, Me.Column25, Me.Column12, Me.Column13, Me.Column21, Me.Column56, Me.Column22, Me.Column23, Me.Column3, Me.Column14, Me.Column5, Me.Column6, Me.Column9, Me.Column17, Me.Column20, Me.Column24, Me.Column26, Me.Column57, Me.Column43, Me.Column49, Me.Column61, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.CalendarColumn1, Me.Column16})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 2120)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 2199)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 189
+        Me.DataGridView1.TabIndex = 190
         '
         'Column11
         '
@@ -3317,55 +3316,55 @@ Partial Class Form251
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 2120)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 2199)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 190
+        Me.TextBox3.TabIndex = 191
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(8, 2326)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 2405)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 191
+        Me.TextBox5.TabIndex = 192
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(164, 2326)
+        Me.Label21.Location = New System.Drawing.Point(164, 2405)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 192
+        Me.Label21.TabIndex = 193
         Me.Label21.Text = "Label21"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 2326)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(290, 2405)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 193
+        Me.DateTimePicker2.TabIndex = 194
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(446, 2326)
+        Me.Button4.Location = New System.Drawing.Point(446, 2405)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 194
+        Me.Button4.TabIndex = 195
         Me.Button4.Text = "Button4"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(552, 2326)
+        Me.Label25.Location = New System.Drawing.Point(552, 2405)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 195
+        Me.Label25.TabIndex = 196
         Me.Label25.Text = ""
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(678, 2326)
+        Me.Button5.Location = New System.Drawing.Point(678, 2405)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 196
+        Me.Button5.TabIndex = 197
         Me.Button5.Text = "Button5"
         '
         'GroupBox22
@@ -3374,7 +3373,7 @@ Partial Class Form251
         Me.GroupBox22.Location = New System.Drawing.Point(606, 83)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox22.TabIndex = 197
+        Me.GroupBox22.TabIndex = 198
         Me.GroupBox22.Text = "GroupBox22"
         Me.GroupBox22.Visible = False
         '
@@ -3394,7 +3393,7 @@ Partial Class Form251
         Me.ListView2.Location = New System.Drawing.Point(8, 83)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
-        Me.ListView2.TabIndex = 198
+        Me.ListView2.TabIndex = 199
         Me.ListView2.Visible = False
         '
         'ColumnHeader9
@@ -3419,10 +3418,10 @@ Partial Class Form251
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(784, 2326)
+        Me.Button8.Location = New System.Drawing.Point(784, 2405)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 199
+        Me.Button8.TabIndex = 200
         Me.Button8.Text = "Button8"
         '
         'ListView3
@@ -3433,7 +3432,7 @@ Partial Class Form251
         Me.ListView3.Location = New System.Drawing.Point(464, 83)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
-        Me.ListView3.TabIndex = 200
+        Me.ListView3.TabIndex = 201
         Me.ListView3.Visible = False
         '
         'ColumnHeader13
@@ -3448,335 +3447,335 @@ Partial Class Form251
         '
         'TextBox51
         '
-        Me.TextBox51.Location = New System.Drawing.Point(8, 2358)
+        Me.TextBox51.Location = New System.Drawing.Point(8, 2437)
         Me.TextBox51.Name = "TextBox51"
         Me.TextBox51.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox51.TabIndex = 201
+        Me.TextBox51.TabIndex = 202
         '
         'Label113
         '
-        Me.Label113.Location = New System.Drawing.Point(164, 2358)
+        Me.Label113.Location = New System.Drawing.Point(164, 2437)
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(120, 20)
-        Me.Label113.TabIndex = 202
+        Me.Label113.TabIndex = 203
         Me.Label113.Text = "Label113"
         '
         'TextBox50
         '
-        Me.TextBox50.Location = New System.Drawing.Point(290, 2358)
+        Me.TextBox50.Location = New System.Drawing.Point(290, 2437)
         Me.TextBox50.Name = "TextBox50"
         Me.TextBox50.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox50.TabIndex = 203
+        Me.TextBox50.TabIndex = 204
         '
         'Label112
         '
-        Me.Label112.Location = New System.Drawing.Point(446, 2358)
+        Me.Label112.Location = New System.Drawing.Point(446, 2437)
         Me.Label112.Name = "Label112"
         Me.Label112.Size = New System.Drawing.Size(120, 20)
-        Me.Label112.TabIndex = 204
+        Me.Label112.TabIndex = 205
         Me.Label112.Text = "Label112"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(572, 2358)
+        Me.Label73.Location = New System.Drawing.Point(572, 2437)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 205
+        Me.Label73.TabIndex = 206
         Me.Label73.Text = ""
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(698, 2358)
+        Me.Label75.Location = New System.Drawing.Point(698, 2437)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
-        Me.Label75.TabIndex = 206
+        Me.Label75.TabIndex = 207
         Me.Label75.Text = "Label75"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(824, 2358)
+        Me.ComboBox1.Location = New System.Drawing.Point(824, 2437)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 207
+        Me.ComboBox1.TabIndex = 208
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(512, 2431)
+        Me.ListBox2.Location = New System.Drawing.Point(512, 2510)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 208
+        Me.ListBox2.TabIndex = 209
         Me.ListBox2.Visible = False
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(8, 2385)
+        Me.Label29.Location = New System.Drawing.Point(8, 2464)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 209
+        Me.Label29.TabIndex = 210
         Me.Label29.Text = ""
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(134, 2385)
+        Me.Label28.Location = New System.Drawing.Point(134, 2464)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 210
+        Me.Label28.TabIndex = 211
         Me.Label28.Text = "Label28"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(260, 2385)
+        Me.TextBox7.Location = New System.Drawing.Point(260, 2464)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 211
+        Me.TextBox7.TabIndex = 212
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(416, 2385)
+        Me.Label27.Location = New System.Drawing.Point(416, 2464)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 212
+        Me.Label27.TabIndex = 213
         Me.Label27.Text = "Label27"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(542, 2385)
+        Me.Label22.Location = New System.Drawing.Point(542, 2464)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 213
+        Me.Label22.TabIndex = 214
         Me.Label22.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(668, 2385)
+        Me.Label20.Location = New System.Drawing.Point(668, 2464)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 214
+        Me.Label20.TabIndex = 215
         Me.Label20.Text = "Label20"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(794, 2385)
+        Me.Label19.Location = New System.Drawing.Point(794, 2464)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 215
+        Me.Label19.TabIndex = 216
         Me.Label19.Text = "Label19"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(8, 2411)
+        Me.Label8.Location = New System.Drawing.Point(8, 2490)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 216
+        Me.Label8.TabIndex = 217
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(134, 2411)
+        Me.Label7.Location = New System.Drawing.Point(134, 2490)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 217
+        Me.Label7.TabIndex = 218
         Me.Label7.Text = "Label7"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(260, 2411)
+        Me.Label6.Location = New System.Drawing.Point(260, 2490)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 218
+        Me.Label6.TabIndex = 219
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(386, 2411)
+        Me.Label5.Location = New System.Drawing.Point(386, 2490)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 219
+        Me.Label5.TabIndex = 220
         Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(512, 2411)
+        Me.TextBox2.Location = New System.Drawing.Point(512, 2490)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 220
+        Me.TextBox2.TabIndex = 221
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(668, 2411)
+        Me.Label4.Location = New System.Drawing.Point(668, 2490)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 221
+        Me.Label4.TabIndex = 222
         Me.Label4.Text = "Label4"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(794, 2411)
+        Me.TextBox8.Location = New System.Drawing.Point(794, 2490)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 222
+        Me.TextBox8.TabIndex = 223
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 2437)
+        Me.Label30.Location = New System.Drawing.Point(8, 2516)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 223
+        Me.Label30.TabIndex = 224
         Me.Label30.Text = "Label30"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(134, 2437)
+        Me.ComboBox2.Location = New System.Drawing.Point(134, 2516)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 224
+        Me.ComboBox2.TabIndex = 225
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(290, 2437)
+        Me.ListBox4.Location = New System.Drawing.Point(290, 2516)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 225
+        Me.ListBox4.TabIndex = 226
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(496, 2437)
+        Me.Label2.Location = New System.Drawing.Point(496, 2516)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 226
+        Me.Label2.TabIndex = 227
         Me.Label2.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(622, 2437)
+        Me.Label45.Location = New System.Drawing.Point(622, 2516)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 227
+        Me.Label45.TabIndex = 228
         Me.Label45.Text = "Label45"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(748, 2437)
+        Me.Label1.Location = New System.Drawing.Point(748, 2516)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 228
+        Me.Label1.TabIndex = 229
         Me.Label1.Text = "Label1"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(8, 2538)
+        Me.Label48.Location = New System.Drawing.Point(8, 2617)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 229
+        Me.Label48.TabIndex = 230
         Me.Label48.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(134, 2538)
+        Me.Label49.Location = New System.Drawing.Point(134, 2617)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 230
+        Me.Label49.TabIndex = 231
         Me.Label49.Text = "Label49"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(260, 2538)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(260, 2617)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 231
+        Me.DomainUpDown1.TabIndex = 232
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(386, 2538)
+        Me.Label207.Location = New System.Drawing.Point(386, 2617)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 232
+        Me.Label207.TabIndex = 233
         Me.Label207.Text = "Label207"
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(512, 2538)
+        Me.ComboBox4.Location = New System.Drawing.Point(512, 2617)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 233
+        Me.ComboBox4.TabIndex = 234
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(668, 2538)
+        Me.Label80.Location = New System.Drawing.Point(668, 2617)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 234
+        Me.Label80.TabIndex = 235
         Me.Label80.Text = "Label80"
         '
         'ListBox13
         '
-        Me.ListBox13.Location = New System.Drawing.Point(8, 2565)
+        Me.ListBox13.Location = New System.Drawing.Point(8, 2644)
         Me.ListBox13.Name = "ListBox13"
         Me.ListBox13.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox13.TabIndex = 235
+        Me.ListBox13.TabIndex = 236
         '
         'ComboBox9
         '
-        Me.ComboBox9.Location = New System.Drawing.Point(214, 2565)
+        Me.ComboBox9.Location = New System.Drawing.Point(214, 2644)
         Me.ComboBox9.Name = "ComboBox9"
         Me.ComboBox9.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox9.TabIndex = 236
+        Me.ComboBox9.TabIndex = 237
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(370, 2565)
+        Me.ProgressBar1.Location = New System.Drawing.Point(370, 2644)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 237
+        Me.ProgressBar1.TabIndex = 238
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(526, 2565)
+        Me.Label72.Location = New System.Drawing.Point(526, 2644)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 238
+        Me.Label72.TabIndex = 239
         Me.Label72.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(652, 2565)
+        Me.Label69.Location = New System.Drawing.Point(652, 2644)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 239
+        Me.Label69.TabIndex = 240
         Me.Label69.Text = ""
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(778, 2565)
+        Me.Label216.Location = New System.Drawing.Point(778, 2644)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(120, 20)
-        Me.Label216.TabIndex = 240
+        Me.Label216.TabIndex = 241
         Me.Label216.Text = ""
         '
         'ListView7
         '
         Me.ListView7.FullRowSelect = True
         Me.ListView7.HideSelection = False
-        Me.ListView7.Location = New System.Drawing.Point(134, 1813)
+        Me.ListView7.Location = New System.Drawing.Point(240, 1818)
         Me.ListView7.Name = "ListView7"
         Me.ListView7.Size = New System.Drawing.Size(450, 150)
-        Me.ListView7.TabIndex = 241
+        Me.ListView7.TabIndex = 242
         Me.ListView7.Visible = False
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(8, 2666)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 2745)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 242
+        Me.ListBox3.TabIndex = 243
         '
         'ToolStrip1
         '
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 243
+        Me.ToolStrip1.TabIndex = 244
         '
         'ToolStrip2
         '
@@ -3784,7 +3783,7 @@ Partial Class Form251
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 50)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip2.TabIndex = 244
+        Me.ToolStrip2.TabIndex = 245
         '
         'ToolStripButton12
         '
@@ -3793,10 +3792,10 @@ Partial Class Form251
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(214, 2666)
+        Me.Label9.Location = New System.Drawing.Point(214, 2745)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 245
+        Me.Label9.TabIndex = 246
         Me.Label9.Text = "Label9"
         '
         'Panel5
@@ -3804,10 +3803,10 @@ Partial Class Form251
         Me.Panel5.Controls.Add(Me.RadioButton8)
         Me.Panel5.Controls.Add(Me.RadioButton7)
         Me.Panel5.Controls.Add(Me.RadioButton6)
-        Me.Panel5.Location = New System.Drawing.Point(340, 2666)
+        Me.Panel5.Location = New System.Drawing.Point(340, 2745)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 58)
-        Me.Panel5.TabIndex = 246
+        Me.Panel5.TabIndex = 247
         '
         'RadioButton8
         '
@@ -3837,10 +3836,10 @@ Partial Class Form251
         '
         Me.Panel6.Controls.Add(Me.RadioButton5)
         Me.Panel6.Controls.Add(Me.RadioButton2)
-        Me.Panel6.Location = New System.Drawing.Point(644, 2666)
+        Me.Panel6.Location = New System.Drawing.Point(644, 2745)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(298, 32)
-        Me.Panel6.TabIndex = 247
+        Me.Panel6.TabIndex = 248
         '
         'RadioButton5
         '
@@ -4073,6 +4072,7 @@ Partial Class Form251
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label74)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.ComboBox15)

@@ -408,7 +408,6 @@ Partial Class Form263
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn43 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn44 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -438,6 +437,7 @@ Partial Class Form263
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.Label94 = New System.Windows.Forms.Label()
         Me.TextBox28 = New System.Windows.Forms.TextBox()
@@ -2855,10 +2855,9 @@ Partial Class Form263
         '
         Me.Panel3.Controls.Add(Me.TextBox10)
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(336, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(268, 70)
+        Me.Panel3.Size = New System.Drawing.Size(268, 38)
         Me.Panel3.TabIndex = 155
         Me.Panel3.Visible = False
         '
@@ -2876,14 +2875,6 @@ Partial Class Form263
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(6, 38)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Button1"
         '
         'DataGridView2
         '
@@ -3064,43 +3055,51 @@ Partial Class Form263
         Me.Label74.TabIndex = 166
         Me.Label74.Text = "Label74"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(260, 1953)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 167
+        Me.Button1.Text = "Button1"
+        '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 1953)
+        Me.Label40.Location = New System.Drawing.Point(366, 1953)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 167
+        Me.Label40.TabIndex = 168
         Me.Label40.Text = "Label40"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(386, 1953)
+        Me.Label94.Location = New System.Drawing.Point(492, 1953)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 168
+        Me.Label94.TabIndex = 169
         Me.Label94.Text = "Label94"
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(512, 1953)
+        Me.TextBox28.Location = New System.Drawing.Point(618, 1953)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox28.TabIndex = 169
+        Me.TextBox28.TabIndex = 170
         '
         'ComboBox21
         '
         Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات", "مبيعات ضريبية الى منشأة", "مبيعات ضريبية الى فرد"})
-        Me.ComboBox21.Location = New System.Drawing.Point(668, 1953)
+        Me.ComboBox21.Location = New System.Drawing.Point(774, 1953)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox21.TabIndex = 170
+        Me.ComboBox21.TabIndex = 171
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(824, 1953)
+        Me.Label16.Location = New System.Drawing.Point(8, 1985)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 171
+        Me.Label16.TabIndex = 172
         Me.Label16.Text = "Label16"
         '
         'Column39
@@ -3145,62 +3144,62 @@ Partial Class Form263
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(8, 1980)
+        Me.TextBox30.Location = New System.Drawing.Point(134, 1985)
         Me.TextBox30.Name = "TextBox30"
         Me.TextBox30.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox30.TabIndex = 172
+        Me.TextBox30.TabIndex = 173
         '
         'TextBox37
         '
-        Me.TextBox37.Location = New System.Drawing.Point(164, 1980)
+        Me.TextBox37.Location = New System.Drawing.Point(290, 1985)
         Me.TextBox37.Name = "TextBox37"
         Me.TextBox37.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox37.TabIndex = 173
+        Me.TextBox37.TabIndex = 174
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(320, 1980)
+        Me.Label95.Location = New System.Drawing.Point(446, 1985)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 174
+        Me.Label95.TabIndex = 175
         Me.Label95.Text = ""
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(446, 1980)
+        Me.TextBox38.Location = New System.Drawing.Point(572, 1985)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox38.TabIndex = 175
+        Me.TextBox38.TabIndex = 176
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(602, 1980)
+        Me.Label96.Location = New System.Drawing.Point(728, 1985)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
-        Me.Label96.TabIndex = 176
+        Me.Label96.TabIndex = 177
         Me.Label96.Text = ""
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(728, 1980)
+        Me.TextBox39.Location = New System.Drawing.Point(8, 2011)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox39.TabIndex = 177
+        Me.TextBox39.TabIndex = 178
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(8, 2006)
+        Me.Label98.Location = New System.Drawing.Point(164, 2011)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 178
+        Me.Label98.TabIndex = 179
         Me.Label98.Text = ""
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(134, 2006)
+        Me.Label100.Location = New System.Drawing.Point(290, 2011)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
-        Me.Label100.TabIndex = 179
+        Me.Label100.TabIndex = 180
         Me.Label100.Text = ""
         '
         'DataGridViewTextBoxColumn48
@@ -3210,165 +3209,165 @@ Partial Class Form263
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(260, 2006)
+        Me.PictureBox3.Location = New System.Drawing.Point(416, 2011)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox3.TabIndex = 180
+        Me.PictureBox3.TabIndex = 181
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(366, 2006)
+        Me.Button14.Location = New System.Drawing.Point(522, 2011)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 181
+        Me.Button14.TabIndex = 182
         Me.Button14.Text = "Button14"
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(472, 2006)
+        Me.PictureBox4.Location = New System.Drawing.Point(628, 2011)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox4.TabIndex = 182
+        Me.PictureBox4.TabIndex = 183
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(578, 2006)
+        Me.PictureBox5.Location = New System.Drawing.Point(734, 2011)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox5.TabIndex = 183
+        Me.PictureBox5.TabIndex = 184
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(684, 2006)
+        Me.Button16.Location = New System.Drawing.Point(840, 2011)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 184
+        Me.Button16.TabIndex = 185
         Me.Button16.Text = "Button16"
         '
         'PictureBox6
         '
-        Me.PictureBox6.Location = New System.Drawing.Point(790, 2006)
+        Me.PictureBox6.Location = New System.Drawing.Point(8, 2097)
         Me.PictureBox6.Name = "PictureBox6"
         Me.PictureBox6.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox6.TabIndex = 185
+        Me.PictureBox6.TabIndex = 186
         '
         'Label107
         '
-        Me.Label107.Location = New System.Drawing.Point(8, 2092)
+        Me.Label107.Location = New System.Drawing.Point(114, 2097)
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
-        Me.Label107.TabIndex = 186
+        Me.Label107.TabIndex = 187
         Me.Label107.Text = "Label107"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(134, 2092)
+        Me.Label26.Location = New System.Drawing.Point(240, 2097)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 187
+        Me.Label26.TabIndex = 188
         Me.Label26.Text = ""
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(260, 2092)
+        Me.Label104.Location = New System.Drawing.Point(366, 2097)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
-        Me.Label104.TabIndex = 188
+        Me.Label104.TabIndex = 189
         Me.Label104.Text = "Label104"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(386, 2092)
+        Me.TextBox40.Location = New System.Drawing.Point(492, 2097)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 189
+        Me.TextBox40.TabIndex = 190
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(542, 2092)
+        Me.TextBox6.Location = New System.Drawing.Point(648, 2097)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 190
+        Me.TextBox6.TabIndex = 191
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(698, 2092)
+        Me.ListBox1.Location = New System.Drawing.Point(8, 2183)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 191
+        Me.ListBox1.TabIndex = 192
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(8, 2193)
+        Me.TextBox42.Location = New System.Drawing.Point(214, 2183)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox42.TabIndex = 192
+        Me.TextBox42.TabIndex = 193
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(164, 2193)
+        Me.PictureBox7.Location = New System.Drawing.Point(370, 2183)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 193
+        Me.PictureBox7.TabIndex = 194
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(270, 2193)
+        Me.Label17.Location = New System.Drawing.Point(476, 2183)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 194
+        Me.Label17.TabIndex = 195
         Me.Label17.Text = "Label17"
         '
         'TextBox44
         '
-        Me.TextBox44.Location = New System.Drawing.Point(396, 2193)
+        Me.TextBox44.Location = New System.Drawing.Point(602, 2183)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox44.TabIndex = 195
+        Me.TextBox44.TabIndex = 196
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(552, 2193)
+        Me.Label14.Location = New System.Drawing.Point(758, 2183)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 196
+        Me.Label14.TabIndex = 197
         Me.Label14.Text = "Label14"
         '
         'TextBox43
         '
-        Me.TextBox43.Location = New System.Drawing.Point(678, 2193)
+        Me.TextBox43.Location = New System.Drawing.Point(8, 2284)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox43.TabIndex = 197
+        Me.TextBox43.TabIndex = 198
         '
         'ButtonX2
         '
-        Me.ButtonX2.Location = New System.Drawing.Point(834, 2193)
+        Me.ButtonX2.Location = New System.Drawing.Point(164, 2284)
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX2.TabIndex = 198
+        Me.ButtonX2.TabIndex = 199
         Me.ButtonX2.Text = "ButtonX2"
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(8, 2279)
+        Me.PictureBox9.Location = New System.Drawing.Point(270, 2284)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 199
+        Me.PictureBox9.TabIndex = 200
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(114, 2279)
+        Me.TextBox45.Location = New System.Drawing.Point(376, 2284)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox45.TabIndex = 200
+        Me.TextBox45.TabIndex = 201
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(270, 2279)
+        Me.PictureBox8.Location = New System.Drawing.Point(532, 2284)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 201
+        Me.PictureBox8.TabIndex = 202
         '
         'GroupPanel1
         '
@@ -3376,7 +3375,7 @@ Partial Class Form263
         Me.GroupPanel1.Location = New System.Drawing.Point(610, 83)
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
-        Me.GroupPanel1.TabIndex = 202
+        Me.GroupPanel1.TabIndex = 203
         Me.GroupPanel1.Text = "GroupPanel1"
         Me.GroupPanel1.Visible = False
         '
@@ -3390,46 +3389,46 @@ Partial Class Form263
         '
         'ComboBox23
         '
-        Me.ComboBox23.Location = New System.Drawing.Point(376, 2279)
+        Me.ComboBox23.Location = New System.Drawing.Point(638, 2284)
         Me.ComboBox23.Name = "ComboBox23"
         Me.ComboBox23.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox23.TabIndex = 203
+        Me.ComboBox23.TabIndex = 204
         '
         'TextBox47
         '
-        Me.TextBox47.Location = New System.Drawing.Point(532, 2279)
+        Me.TextBox47.Location = New System.Drawing.Point(794, 2284)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox47.TabIndex = 204
+        Me.TextBox47.TabIndex = 205
         '
         'Label110
         '
-        Me.Label110.Location = New System.Drawing.Point(688, 2279)
+        Me.Label110.Location = New System.Drawing.Point(8, 2370)
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
-        Me.Label110.TabIndex = 205
+        Me.Label110.TabIndex = 206
         Me.Label110.Text = "Label110"
         '
         'TextBox48
         '
-        Me.TextBox48.Location = New System.Drawing.Point(814, 2279)
+        Me.TextBox48.Location = New System.Drawing.Point(134, 2370)
         Me.TextBox48.Name = "TextBox48"
         Me.TextBox48.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox48.TabIndex = 206
+        Me.TextBox48.TabIndex = 207
         '
         'TextBox49
         '
-        Me.TextBox49.Location = New System.Drawing.Point(8, 2365)
+        Me.TextBox49.Location = New System.Drawing.Point(290, 2370)
         Me.TextBox49.Name = "TextBox49"
         Me.TextBox49.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox49.TabIndex = 207
+        Me.TextBox49.TabIndex = 208
         '
         'Label111
         '
-        Me.Label111.Location = New System.Drawing.Point(164, 2365)
+        Me.Label111.Location = New System.Drawing.Point(446, 2370)
         Me.Label111.Name = "Label111"
         Me.Label111.Size = New System.Drawing.Size(120, 20)
-        Me.Label111.TabIndex = 208
+        Me.Label111.TabIndex = 209
         Me.Label111.Text = ""
         '
         'DataGridViewTextBoxColumn49
@@ -3442,10 +3441,10 @@ Partial Class Form263
         Me.ListView7.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader34, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42})
         Me.ListView7.FullRowSelect = True
         Me.ListView7.HideSelection = False
-        Me.ListView7.Location = New System.Drawing.Point(396, 2213)
+        Me.ListView7.Location = New System.Drawing.Point(602, 2203)
         Me.ListView7.Name = "ListView7"
         Me.ListView7.Size = New System.Drawing.Size(450, 150)
-        Me.ListView7.TabIndex = 209
+        Me.ListView7.TabIndex = 210
         Me.ListView7.Visible = False
         '
         'ColumnHeader34
@@ -3490,55 +3489,55 @@ Partial Class Form263
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 2365)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(572, 2370)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 210
+        Me.DateTimePicker1.TabIndex = 211
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(446, 2365)
+        Me.Label216.Location = New System.Drawing.Point(728, 2370)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(120, 20)
-        Me.Label216.TabIndex = 211
+        Me.Label216.TabIndex = 212
         Me.Label216.Text = ""
         '
         'Label217
         '
-        Me.Label217.Location = New System.Drawing.Point(572, 2365)
+        Me.Label217.Location = New System.Drawing.Point(854, 2370)
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
-        Me.Label217.TabIndex = 212
+        Me.Label217.TabIndex = 213
         Me.Label217.Text = "Label217"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(698, 2365)
+        Me.Label55.Location = New System.Drawing.Point(8, 2396)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 213
+        Me.Label55.TabIndex = 214
         Me.Label55.Text = "Label55"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(824, 2365)
+        Me.ComboBox19.Location = New System.Drawing.Point(134, 2396)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 214
+        Me.ComboBox19.TabIndex = 215
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(8, 2392)
+        Me.TextBox17.Location = New System.Drawing.Point(290, 2396)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox17.TabIndex = 215
+        Me.TextBox17.TabIndex = 216
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(164, 2392)
+        Me.Label46.Location = New System.Drawing.Point(446, 2396)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 216
+        Me.Label46.TabIndex = 217
         Me.Label46.Text = "Label46"
         '
         'ToolStrip1
@@ -3547,7 +3546,7 @@ Partial Class Form263
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 217
+        Me.ToolStrip1.TabIndex = 218
         '
         'ToolStripButton1
         '
@@ -3575,7 +3574,7 @@ Partial Class Form263
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 50)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip2.TabIndex = 218
+        Me.ToolStrip2.TabIndex = 219
         '
         'ToolStripLabel1
         '
@@ -3649,87 +3648,87 @@ Partial Class Form263
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(290, 2392)
+        Me.ComboBox3.Location = New System.Drawing.Point(572, 2396)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 219
+        Me.ComboBox3.TabIndex = 220
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(446, 2392)
+        Me.TextBox1.Location = New System.Drawing.Point(728, 2396)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 220
+        Me.TextBox1.TabIndex = 221
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(602, 2392)
+        Me.Label9.Location = New System.Drawing.Point(8, 2423)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 221
+        Me.Label9.TabIndex = 222
         Me.Label9.Text = "Label9"
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(728, 2392)
+        Me.RadioButton1.Location = New System.Drawing.Point(134, 2423)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton1.TabIndex = 222
+        Me.RadioButton1.TabIndex = 223
         Me.RadioButton1.Text = "RadioButton1"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(8, 2419)
+        Me.Label35.Location = New System.Drawing.Point(280, 2423)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 223
+        Me.Label35.TabIndex = 224
         Me.Label35.Text = "Label35"
         '
         'Label101
         '
-        Me.Label101.Location = New System.Drawing.Point(134, 2419)
+        Me.Label101.Location = New System.Drawing.Point(406, 2423)
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
-        Me.Label101.TabIndex = 224
+        Me.Label101.TabIndex = 225
         Me.Label101.Text = "Label101"
         '
         'Label97
         '
-        Me.Label97.Location = New System.Drawing.Point(260, 2419)
+        Me.Label97.Location = New System.Drawing.Point(532, 2423)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
-        Me.Label97.TabIndex = 225
+        Me.Label97.TabIndex = 226
         Me.Label97.Text = "Label97"
         '
         'Label103
         '
-        Me.Label103.Location = New System.Drawing.Point(386, 2419)
+        Me.Label103.Location = New System.Drawing.Point(658, 2423)
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
-        Me.Label103.TabIndex = 226
+        Me.Label103.TabIndex = 227
         Me.Label103.Text = "Label103"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(512, 2419)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 2449)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 227
+        Me.ListBox3.TabIndex = 228
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(718, 2419)
+        Me.Label11.Location = New System.Drawing.Point(214, 2449)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 228
+        Me.Label11.TabIndex = 229
         Me.Label11.Text = "Label11"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(8, 2520)
+        Me.ProgressBar1.Location = New System.Drawing.Point(340, 2449)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 229
+        Me.ProgressBar1.TabIndex = 230
         '
         'ContextMenuStrip1
         '
@@ -3779,55 +3778,55 @@ Partial Class Form263
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(164, 2520)
+        Me.ListBox6.Location = New System.Drawing.Point(496, 2449)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 230
+        Me.ListBox6.TabIndex = 231
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(370, 2520)
+        Me.ListBox5.Location = New System.Drawing.Point(702, 2449)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 231
+        Me.ListBox5.TabIndex = 232
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(576, 2520)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 2550)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 232
+        Me.ListBox7.TabIndex = 233
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(782, 2520)
+        Me.Button17.Location = New System.Drawing.Point(214, 2550)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 233
+        Me.Button17.TabIndex = 234
         Me.Button17.Text = "Button17"
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(8, 2621)
+        Me.Button20.Location = New System.Drawing.Point(320, 2550)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 234
+        Me.Button20.TabIndex = 235
         Me.Button20.Text = "Button20"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(114, 2621)
+        Me.Button19.Location = New System.Drawing.Point(426, 2550)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
-        Me.Button19.TabIndex = 235
+        Me.Button19.TabIndex = 236
         Me.Button19.Text = "Button19"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(220, 2621)
+        Me.Button18.Location = New System.Drawing.Point(532, 2550)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 236
+        Me.Button18.TabIndex = 237
         Me.Button18.Text = "Button18"
         '
         'DataGridViewTextBoxColumn50
@@ -3852,18 +3851,18 @@ Partial Class Form263
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(326, 2621)
+        Me.Label69.Location = New System.Drawing.Point(638, 2550)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 237
+        Me.Label69.TabIndex = 238
         Me.Label69.Text = ""
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(452, 2621)
+        Me.Label72.Location = New System.Drawing.Point(764, 2550)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 238
+        Me.Label72.TabIndex = 239
         Me.Label72.Text = ""
         '
         'DataGridViewTextBoxColumn54
@@ -3890,10 +3889,10 @@ Partial Class Form263
         '
         Me.Panel5.Controls.Add(Me.RadioButton5)
         Me.Panel5.Controls.Add(Me.RadioButton2)
-        Me.Panel5.Location = New System.Drawing.Point(578, 2621)
+        Me.Panel5.Location = New System.Drawing.Point(8, 2651)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 32)
-        Me.Panel5.TabIndex = 239
+        Me.Panel5.TabIndex = 240
         '
         'RadioButton5
         '
@@ -3916,10 +3915,10 @@ Partial Class Form263
         Me.Panel6.Controls.Add(Me.RadioButton8)
         Me.Panel6.Controls.Add(Me.RadioButton7)
         Me.Panel6.Controls.Add(Me.RadioButton6)
-        Me.Panel6.Location = New System.Drawing.Point(8, 2659)
+        Me.Panel6.Location = New System.Drawing.Point(312, 2651)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(298, 58)
-        Me.Panel6.TabIndex = 240
+        Me.Panel6.TabIndex = 241
         '
         'RadioButton8
         '
@@ -4215,6 +4214,7 @@ Partial Class Form263
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label74)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label94)
         Me.Controls.Add(Me.TextBox28)

@@ -78,8 +78,8 @@ Partial Class Form3
         Me.components = New System.ComponentModel.Container()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.Label73 = New System.Windows.Forms.Label()
@@ -102,7 +102,6 @@ Partial Class Form3
         Me.Label60 = New System.Windows.Forms.Label()
         Me.ListBox7 = New System.Windows.Forms.ListBox()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
-        Me.Label72 = New System.Windows.Forms.Label()
         Me.Label61 = New System.Windows.Forms.Label()
         Me.Label62 = New System.Windows.Forms.Label()
         Me.Label63 = New System.Windows.Forms.Label()
@@ -114,6 +113,7 @@ Partial Class Form3
         Me.Label69 = New System.Windows.Forms.Label()
         Me.Label70 = New System.Windows.Forms.Label()
         Me.Label71 = New System.Windows.Forms.Label()
+        Me.Label72 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
@@ -160,12 +160,12 @@ Partial Class Form3
         Me.Label20 = New System.Windows.Forms.Label()
         Me.Label21 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label28 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.Label28 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label36 = New System.Windows.Forms.Label()
         Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.Label36 = New System.Windows.Forms.Label()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label34 = New System.Windows.Forms.Label()
         Me.Label33 = New System.Windows.Forms.Label()
@@ -178,10 +178,10 @@ Partial Class Form3
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.Label43 = New System.Windows.Forms.Label()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label42 = New System.Windows.Forms.Label()
         Me.MainMenu1 = New System.Windows.Forms.MainMenu()
         Me.MenuItem8 = New System.Windows.Forms.MenuItem()
@@ -200,8 +200,8 @@ Partial Class Form3
         Me.Label19 = New System.Windows.Forms.Label()
         Me.Label22 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
         Me.Label44 = New System.Windows.Forms.Label()
         Me.DataGrid1 = New System.Windows.Forms.DataGrid()
         Me.Label37 = New System.Windows.Forms.Label()
@@ -209,20 +209,20 @@ Partial Class Form3
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.Label45 = New System.Windows.Forms.Label()
         Me.Label46 = New System.Windows.Forms.Label()
         Me.Label47 = New System.Windows.Forms.Label()
-        Me.Label45 = New System.Windows.Forms.Label()
         Me.Label48 = New System.Windows.Forms.Label()
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.Label49 = New System.Windows.Forms.Label()
         Me.Label50 = New System.Windows.Forms.Label()
         Me.Label51 = New System.Windows.Forms.Label()
-        Me.Label53 = New System.Windows.Forms.Label()
-        Me.Label49 = New System.Windows.Forms.Label()
         Me.Label52 = New System.Windows.Forms.Label()
+        Me.Label53 = New System.Windows.Forms.Label()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
+        Me.Label54 = New System.Windows.Forms.Label()
         Me.Label55 = New System.Windows.Forms.Label()
         Me.Label56 = New System.Windows.Forms.Label()
-        Me.Label54 = New System.Windows.Forms.Label()
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
         Me.Label90 = New System.Windows.Forms.Label()
         Me.Label77 = New System.Windows.Forms.Label()
@@ -266,21 +266,12 @@ Partial Class Form3
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 1
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
-        '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
         '
         'Label80
         '
@@ -290,37 +281,45 @@ Partial Class Form3
         Me.Label80.TabIndex = 2
         Me.Label80.Text = "Label80"
         '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(260, 8)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 3
+        Me.Label81.Text = "Label81"
+        '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(260, 8)
+        Me.Button20.Location = New System.Drawing.Point(386, 8)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 3
+        Me.Button20.TabIndex = 4
         Me.Button20.Text = "Button20"
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(366, 8)
+        Me.Label82.Location = New System.Drawing.Point(492, 8)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
-        Me.Label82.TabIndex = 4
+        Me.Label82.TabIndex = 5
         Me.Label82.Text = "Label82"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(492, 8)
+        Me.Label73.Location = New System.Drawing.Point(618, 8)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 5
+        Me.Label73.TabIndex = 6
         Me.Label73.Text = "Label73"
         '
         'GroupBox12
         '
         Me.GroupBox12.Controls.Add(Me.Label75)
-        Me.GroupBox12.Location = New System.Drawing.Point(150, 8)
+        Me.GroupBox12.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox12.TabIndex = 6
+        Me.GroupBox12.TabIndex = 7
         Me.GroupBox12.Text = "GroupBox12"
         Me.GroupBox12.Visible = False
         '
@@ -334,790 +333,783 @@ Partial Class Form3
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(618, 8)
+        Me.Label74.Location = New System.Drawing.Point(744, 8)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 7
+        Me.Label74.TabIndex = 8
         Me.Label74.Text = "Label74"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(744, 8)
+        Me.Button21.Location = New System.Drawing.Point(870, 8)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 8
+        Me.Button21.TabIndex = 9
         Me.Button21.Text = "Button21"
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(850, 8)
+        Me.Label76.Location = New System.Drawing.Point(8, 40)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
-        Me.Label76.TabIndex = 9
+        Me.Label76.TabIndex = 10
         Me.Label76.Text = "Label76"
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(8, 40)
+        Me.Button22.Location = New System.Drawing.Point(134, 40)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
-        Me.Button22.TabIndex = 10
+        Me.Button22.TabIndex = 11
         Me.Button22.Text = "Button22"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(114, 40)
+        Me.Label57.Location = New System.Drawing.Point(240, 40)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 11
+        Me.Label57.TabIndex = 12
         Me.Label57.Text = "Label57"
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(240, 40)
+        Me.ListBox5.Location = New System.Drawing.Point(366, 40)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 12
+        Me.ListBox5.TabIndex = 13
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(446, 40)
+        Me.ListBox6.Location = New System.Drawing.Point(572, 40)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 13
+        Me.ListBox6.TabIndex = 14
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label40)
-        Me.GroupBox4.Location = New System.Drawing.Point(652, 40)
+        Me.GroupBox4.Location = New System.Drawing.Point(778, 40)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox4.TabIndex = 14
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 15
         Me.GroupBox4.Text = "GroupBox4"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(8, 20)
+        Me.Label40.Location = New System.Drawing.Point(8, 141)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 0
+        Me.Label40.TabIndex = 16
         Me.Label40.Text = "Label40"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(794, 40)
+        Me.Label38.Location = New System.Drawing.Point(134, 141)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 15
+        Me.Label38.TabIndex = 17
         Me.Label38.Text = "Label38"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(8, 141)
+        Me.Label39.Location = New System.Drawing.Point(260, 141)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 16
+        Me.Label39.TabIndex = 18
         Me.Label39.Text = "Label39"
         '
         'GroupBox9
         '
-        Me.GroupBox9.Controls.Add(Me.Label58)
-        Me.GroupBox9.Location = New System.Drawing.Point(292, 8)
+        Me.GroupBox9.Location = New System.Drawing.Point(356, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox9.TabIndex = 17
+        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.TabIndex = 19
         Me.GroupBox9.Text = "GroupBox9"
         Me.GroupBox9.Visible = False
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(8, 20)
+        Me.Label58.Location = New System.Drawing.Point(386, 141)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 0
+        Me.Label58.TabIndex = 20
         Me.Label58.Text = "Label58"
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(134, 141)
+        Me.Label59.Location = New System.Drawing.Point(512, 141)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 18
+        Me.Label59.TabIndex = 21
         Me.Label59.Text = "Label59"
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(260, 141)
+        Me.Label60.Location = New System.Drawing.Point(638, 141)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 19
+        Me.Label60.TabIndex = 22
         Me.Label60.Text = "Label60"
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(386, 141)
+        Me.ListBox7.Location = New System.Drawing.Point(764, 141)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 20
+        Me.ListBox7.TabIndex = 23
         '
         'GroupBox10
         '
-        Me.GroupBox10.Controls.Add(Me.Label72)
-        Me.GroupBox10.Location = New System.Drawing.Point(434, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(562, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox10.TabIndex = 21
+        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.TabIndex = 24
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
-        'Label72
-        '
-        Me.Label72.Location = New System.Drawing.Point(8, 20)
-        Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 0
-        Me.Label72.Text = "Label72"
-        '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(592, 141)
+        Me.Label61.Location = New System.Drawing.Point(8, 242)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 22
+        Me.Label61.TabIndex = 25
         Me.Label61.Text = "Label61"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(718, 141)
+        Me.Label62.Location = New System.Drawing.Point(134, 242)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 23
+        Me.Label62.TabIndex = 26
         Me.Label62.Text = ""
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(844, 141)
+        Me.Label63.Location = New System.Drawing.Point(260, 242)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 24
+        Me.Label63.TabIndex = 27
         Me.Label63.Text = "Label63"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(8, 242)
+        Me.Label64.Location = New System.Drawing.Point(386, 242)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 25
+        Me.Label64.TabIndex = 28
         Me.Label64.Text = "Label64"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(134, 242)
+        Me.Label65.Location = New System.Drawing.Point(512, 242)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 26
+        Me.Label65.TabIndex = 29
         Me.Label65.Text = "Label65"
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(260, 242)
+        Me.Label66.Location = New System.Drawing.Point(638, 242)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 27
+        Me.Label66.TabIndex = 30
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(386, 242)
+        Me.Label67.Location = New System.Drawing.Point(764, 242)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 28
+        Me.Label67.TabIndex = 31
         Me.Label67.Text = "Label67"
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(512, 242)
+        Me.Label68.Location = New System.Drawing.Point(8, 268)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 29
+        Me.Label68.TabIndex = 32
         Me.Label68.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(638, 242)
+        Me.Label69.Location = New System.Drawing.Point(134, 268)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 30
+        Me.Label69.TabIndex = 33
         Me.Label69.Text = ""
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(764, 242)
+        Me.Label70.Location = New System.Drawing.Point(260, 268)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 31
+        Me.Label70.TabIndex = 34
         Me.Label70.Text = ""
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(8, 268)
+        Me.Label71.Location = New System.Drawing.Point(386, 268)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 32
+        Me.Label71.TabIndex = 35
         Me.Label71.Text = ""
+        '
+        'Label72
+        '
+        Me.Label72.Location = New System.Drawing.Point(512, 268)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(120, 20)
+        Me.Label72.TabIndex = 36
+        Me.Label72.Text = "Label72"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(134, 268)
+        Me.Button1.Location = New System.Drawing.Point(638, 268)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 33
+        Me.Button1.TabIndex = 37
         Me.Button1.Text = "Button1"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(240, 268)
+        Me.Button2.Location = New System.Drawing.Point(744, 268)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 34
+        Me.Button2.TabIndex = 38
         Me.Button2.Text = "Button2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(346, 268)
+        Me.Button3.Location = New System.Drawing.Point(850, 268)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 35
+        Me.Button3.TabIndex = 39
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(452, 268)
+        Me.Button4.Location = New System.Drawing.Point(8, 300)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 36
+        Me.Button4.TabIndex = 40
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(558, 268)
+        Me.Button5.Location = New System.Drawing.Point(114, 300)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 37
+        Me.Button5.TabIndex = 41
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(664, 268)
+        Me.Button6.Location = New System.Drawing.Point(220, 300)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 38
+        Me.Button6.TabIndex = 42
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(770, 268)
+        Me.Button7.Location = New System.Drawing.Point(326, 300)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 39
+        Me.Button7.TabIndex = 43
         Me.Button7.Text = "Button7"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(876, 268)
+        Me.Button8.Location = New System.Drawing.Point(432, 300)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 40
+        Me.Button8.TabIndex = 44
         Me.Button8.Text = "Button8"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(8, 300)
+        Me.Button9.Location = New System.Drawing.Point(538, 300)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 41
+        Me.Button9.TabIndex = 45
         Me.Button9.Text = "Button9"
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(114, 300)
+        Me.Button10.Location = New System.Drawing.Point(644, 300)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
-        Me.Button10.TabIndex = 42
+        Me.Button10.TabIndex = 46
         Me.Button10.Text = "Button10"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(220, 300)
+        Me.Button11.Location = New System.Drawing.Point(750, 300)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 43
+        Me.Button11.TabIndex = 47
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(326, 300)
+        Me.Button12.Location = New System.Drawing.Point(856, 300)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 44
+        Me.Button12.TabIndex = 48
         Me.Button12.Text = "Button12"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(432, 300)
+        Me.Button13.Location = New System.Drawing.Point(8, 332)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 45
+        Me.Button13.TabIndex = 49
         Me.Button13.Text = "Button13"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(538, 300)
+        Me.Button14.Location = New System.Drawing.Point(114, 332)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 46
+        Me.Button14.TabIndex = 50
         Me.Button14.Text = "Button14"
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(644, 300)
+        Me.Button15.Location = New System.Drawing.Point(220, 332)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
-        Me.Button15.TabIndex = 47
+        Me.Button15.TabIndex = 51
         Me.Button15.Text = "Button15"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(750, 300)
+        Me.Button16.Location = New System.Drawing.Point(326, 332)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 48
+        Me.Button16.TabIndex = 52
         Me.Button16.Text = "Button16"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(856, 300)
+        Me.Button17.Location = New System.Drawing.Point(432, 332)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 49
+        Me.Button17.TabIndex = 53
         Me.Button17.Text = "Button17"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(8, 332)
+        Me.Button18.Location = New System.Drawing.Point(538, 332)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 50
+        Me.Button18.TabIndex = 54
         Me.Button18.Text = "Button18"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(114, 332)
+        Me.Button19.Location = New System.Drawing.Point(644, 332)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
-        Me.Button19.TabIndex = 51
+        Me.Button19.TabIndex = 55
         Me.Button19.Text = "Button19"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(220, 332)
+        Me.ProgressBar1.Location = New System.Drawing.Point(750, 332)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 52
+        Me.ProgressBar1.TabIndex = 56
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(376, 332)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(8, 364)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 53
+        Me.DomainUpDown1.TabIndex = 57
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(502, 332)
+        Me.Label207.Location = New System.Drawing.Point(134, 364)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 54
+        Me.Label207.TabIndex = 58
         Me.Label207.Text = "Label207"
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(628, 332)
+        Me.Label78.Location = New System.Drawing.Point(260, 364)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
-        Me.Label78.TabIndex = 55
+        Me.Label78.TabIndex = 59
         Me.Label78.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(754, 332)
+        Me.Label4.Location = New System.Drawing.Point(386, 364)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 56
+        Me.Label4.TabIndex = 60
         Me.Label4.Text = "Label4"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(8, 364)
+        Me.Label3.Location = New System.Drawing.Point(512, 364)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 57
+        Me.Label3.TabIndex = 61
         Me.Label3.Text = "Label3"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(134, 364)
+        Me.Label5.Location = New System.Drawing.Point(638, 364)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 58
+        Me.Label5.TabIndex = 62
         Me.Label5.Text = "Label5"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 364)
+        Me.Label7.Location = New System.Drawing.Point(764, 364)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 59
+        Me.Label7.TabIndex = 63
         Me.Label7.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(386, 364)
+        Me.Label8.Location = New System.Drawing.Point(8, 390)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 60
+        Me.Label8.TabIndex = 64
         Me.Label8.Text = "Label8"
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(512, 364)
+        Me.Label9.Location = New System.Drawing.Point(134, 390)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 61
+        Me.Label9.TabIndex = 65
         Me.Label9.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(638, 364)
+        Me.Label10.Location = New System.Drawing.Point(260, 390)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 62
+        Me.Label10.TabIndex = 66
         Me.Label10.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(764, 364)
+        Me.Label11.Location = New System.Drawing.Point(386, 390)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 63
+        Me.Label11.TabIndex = 67
         Me.Label11.Text = ""
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 390)
+        Me.Label12.Location = New System.Drawing.Point(512, 390)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 64
+        Me.Label12.TabIndex = 68
         Me.Label12.Text = ""
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(134, 390)
+        Me.Label13.Location = New System.Drawing.Point(638, 390)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 65
+        Me.Label13.TabIndex = 69
         Me.Label13.Text = "Label13"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(260, 390)
+        Me.Label14.Location = New System.Drawing.Point(764, 390)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 66
+        Me.Label14.TabIndex = 70
         Me.Label14.Text = "Label14"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(386, 390)
+        Me.Label15.Location = New System.Drawing.Point(8, 416)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 67
+        Me.Label15.TabIndex = 71
         Me.Label15.Text = "Label15"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(512, 390)
+        Me.Label16.Location = New System.Drawing.Point(134, 416)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 68
+        Me.Label16.TabIndex = 72
         Me.Label16.Text = "Label16"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(638, 390)
+        Me.TextBox1.Location = New System.Drawing.Point(260, 416)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 69
+        Me.TextBox1.TabIndex = 73
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(794, 390)
+        Me.TextBox2.Location = New System.Drawing.Point(416, 416)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 70
+        Me.TextBox2.TabIndex = 74
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(8, 416)
+        Me.Label23.Location = New System.Drawing.Point(572, 416)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 71
+        Me.Label23.TabIndex = 75
         Me.Label23.Text = "Label23"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(134, 416)
+        Me.Label27.Location = New System.Drawing.Point(698, 416)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 72
+        Me.Label27.TabIndex = 76
         Me.Label27.Text = "Label27"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(260, 416)
+        Me.Label26.Location = New System.Drawing.Point(824, 416)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 73
+        Me.Label26.TabIndex = 77
         Me.Label26.Text = "Label26"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(386, 416)
+        Me.Label25.Location = New System.Drawing.Point(8, 442)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 74
+        Me.Label25.TabIndex = 78
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(512, 416)
+        Me.Label24.Location = New System.Drawing.Point(134, 442)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 75
+        Me.Label24.TabIndex = 79
         Me.Label24.Text = "Label24"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(638, 416)
+        Me.Label20.Location = New System.Drawing.Point(260, 442)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 76
+        Me.Label20.TabIndex = 80
         Me.Label20.Text = "Label20"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(764, 416)
+        Me.Label21.Location = New System.Drawing.Point(386, 442)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 77
+        Me.Label21.TabIndex = 81
         Me.Label21.Text = "Label21"
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label30)
-        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(576, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(768, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox1.TabIndex = 78
+        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.TabIndex = 82
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.TabIndex = 0
+        Me.Label28.Text = ""
+        '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 20)
+        Me.Label30.Location = New System.Drawing.Point(512, 442)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 0
+        Me.Label30.TabIndex = 83
         Me.Label30.Text = "Label30"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(134, 20)
+        Me.Label29.Location = New System.Drawing.Point(638, 442)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 1
+        Me.Label29.TabIndex = 84
         Me.Label29.Text = "Label29"
-        '
-        'Label28
-        '
-        Me.Label28.Location = New System.Drawing.Point(8, 46)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 2
-        Me.Label28.Text = ""
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Label36)
         Me.GroupBox2.Controls.Add(Me.TextBox6)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
-        Me.GroupBox2.TabIndex = 79
+        Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox2.TabIndex = 85
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(8, 20)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 0
-        Me.Label36.Text = "Label36"
-        '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox6.Location = New System.Drawing.Point(8, 20)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 1
+        Me.TextBox6.TabIndex = 0
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(764, 442)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(120, 20)
+        Me.Label36.TabIndex = 86
+        Me.Label36.Text = "Label36"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(8, 442)
+        Me.Label35.Location = New System.Drawing.Point(8, 468)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 80
+        Me.Label35.TabIndex = 87
         Me.Label35.Text = "Label35"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(134, 442)
+        Me.Label34.Location = New System.Drawing.Point(134, 468)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 81
+        Me.Label34.TabIndex = 88
         Me.Label34.Text = "Label34"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(260, 442)
+        Me.Label33.Location = New System.Drawing.Point(260, 468)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 82
+        Me.Label33.TabIndex = 89
         Me.Label33.Text = "Label33"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(386, 442)
+        Me.Label32.Location = New System.Drawing.Point(386, 468)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 83
+        Me.Label32.TabIndex = 90
         Me.Label32.Text = "Label32"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(512, 442)
+        Me.Label31.Location = New System.Drawing.Point(512, 468)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 84
+        Me.Label31.TabIndex = 91
         Me.Label31.Text = "Label31"
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(638, 462)
+        Me.ListBox2.Location = New System.Drawing.Point(638, 488)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 85
+        Me.ListBox2.TabIndex = 92
         Me.ListBox2.Visible = False
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(638, 442)
+        Me.TextBox5.Location = New System.Drawing.Point(638, 468)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 86
+        Me.TextBox5.TabIndex = 93
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(794, 442)
+        Me.TextBox4.Location = New System.Drawing.Point(794, 468)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 87
+        Me.TextBox4.TabIndex = 94
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(8, 468)
+        Me.TextBox3.Location = New System.Drawing.Point(8, 494)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 88
+        Me.TextBox3.TabIndex = 95
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(164, 468)
+        Me.ComboBox1.Location = New System.Drawing.Point(164, 494)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 89
+        Me.ComboBox1.TabIndex = 96
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(320, 468)
+        Me.Label6.Location = New System.Drawing.Point(320, 494)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 90
+        Me.Label6.TabIndex = 97
         Me.Label6.Text = "Label6"
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label43)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.GroupBox3.Controls.Add(Me.Label41)
         Me.GroupBox3.Controls.Add(Me.ListBox1)
-        Me.GroupBox3.Location = New System.Drawing.Point(306, 8)
+        Me.GroupBox3.Location = New System.Drawing.Point(180, 8)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
-        Me.GroupBox3.TabIndex = 91
+        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.TabIndex = 98
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(8, 20)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 0
-        Me.Label43.Text = "Label43"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 20)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(8, 46)
+        Me.Label41.Location = New System.Drawing.Point(164, 20)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 2
+        Me.Label41.TabIndex = 1
         Me.Label41.Text = "Label41"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(134, 46)
+        Me.ListBox1.Location = New System.Drawing.Point(8, 46)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 3
+        Me.ListBox1.TabIndex = 2
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(446, 494)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 99
+        Me.Label43.Text = "Label43"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(446, 468)
+        Me.Label42.Location = New System.Drawing.Point(572, 494)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 92
+        Me.Label42.TabIndex = 100
         Me.Label42.Text = "Label42"
         '
         'MainMenu1
@@ -1176,281 +1168,273 @@ Partial Class Form3
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(572, 468)
+        Me.Label17.Location = New System.Drawing.Point(698, 494)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 93
+        Me.Label17.TabIndex = 101
         Me.Label17.Text = "Label17"
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(698, 468)
+        Me.PictureBox2.Location = New System.Drawing.Point(824, 494)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 94
+        Me.PictureBox2.TabIndex = 102
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(804, 468)
+        Me.Label18.Location = New System.Drawing.Point(8, 580)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 95
+        Me.Label18.TabIndex = 103
         Me.Label18.Text = "Label18"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 554)
+        Me.Label19.Location = New System.Drawing.Point(134, 580)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 96
+        Me.Label19.TabIndex = 104
         Me.Label19.Text = "Label19"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(134, 554)
+        Me.Label22.Location = New System.Drawing.Point(260, 580)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 97
+        Me.Label22.TabIndex = 105
         Me.Label22.Text = "Label22"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label1)
         Me.GroupBox5.Controls.Add(Me.Label2)
-        Me.GroupBox5.Location = New System.Drawing.Point(654, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(478, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox5.TabIndex = 98
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.TabIndex = 106
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label1
-        '
-        Me.Label1.Location = New System.Drawing.Point(8, 20)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Label1"
-        '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(134, 20)
+        Me.Label2.Location = New System.Drawing.Point(8, 20)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 1
+        Me.Label2.TabIndex = 0
         Me.Label2.Text = ""
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(386, 580)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(120, 20)
+        Me.Label1.TabIndex = 107
+        Me.Label1.Text = "Label1"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(260, 554)
+        Me.Label44.Location = New System.Drawing.Point(512, 580)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 99
+        Me.Label44.TabIndex = 108
         Me.Label44.Text = "Label44"
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 580)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 606)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 100
+        Me.DataGrid1.TabIndex = 109
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(774, 580)
+        Me.Label37.Location = New System.Drawing.Point(774, 606)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 101
+        Me.Label37.TabIndex = 110
         Me.Label37.Text = "Label37"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 786)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 812)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 102
+        Me.DateTimePicker2.TabIndex = 111
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(164, 786)
+        Me.ListBox3.Location = New System.Drawing.Point(164, 812)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 103
+        Me.ListBox3.TabIndex = 112
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(370, 786)
+        Me.ListBox4.Location = New System.Drawing.Point(370, 812)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 104
+        Me.ListBox4.TabIndex = 113
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label46)
-        Me.GroupBox6.Controls.Add(Me.Label47)
-        Me.GroupBox6.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(620, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox6.TabIndex = 105
+        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.TabIndex = 114
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(576, 812)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(120, 20)
+        Me.Label45.TabIndex = 115
+        Me.Label45.Text = "Label45"
+        '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(8, 20)
+        Me.Label46.Location = New System.Drawing.Point(702, 812)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 0
+        Me.Label46.TabIndex = 116
         Me.Label46.Text = "Label46"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(134, 20)
+        Me.Label47.Location = New System.Drawing.Point(828, 812)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 1
+        Me.Label47.TabIndex = 117
         Me.Label47.Text = "Label47"
-        '
-        'Label45
-        '
-        Me.Label45.Location = New System.Drawing.Point(576, 786)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 106
-        Me.Label45.Text = "Label45"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(702, 786)
+        Me.Label48.Location = New System.Drawing.Point(8, 913)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 107
+        Me.Label48.TabIndex = 118
         Me.Label48.Text = "Label48"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label50)
-        Me.GroupBox7.Controls.Add(Me.Label51)
-        Me.GroupBox7.Controls.Add(Me.Label53)
-        Me.GroupBox7.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 108
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 119
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
+        'Label49
+        '
+        Me.Label49.Location = New System.Drawing.Point(134, 913)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(120, 20)
+        Me.Label49.TabIndex = 120
+        Me.Label49.Text = "Label49"
+        '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(8, 20)
+        Me.Label50.Location = New System.Drawing.Point(260, 913)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 0
+        Me.Label50.TabIndex = 121
         Me.Label50.Text = "Label50"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 20)
+        Me.Label51.Location = New System.Drawing.Point(386, 913)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 1
+        Me.Label51.TabIndex = 122
         Me.Label51.Text = "Label51"
-        '
-        'Label53
-        '
-        Me.Label53.Location = New System.Drawing.Point(8, 46)
-        Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 2
-        Me.Label53.Text = "Label53"
-        '
-        'Label49
-        '
-        Me.Label49.Location = New System.Drawing.Point(828, 786)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 109
-        Me.Label49.Text = "Label49"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(8, 887)
+        Me.Label52.Location = New System.Drawing.Point(512, 913)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 110
+        Me.Label52.TabIndex = 123
         Me.Label52.Text = "Label52"
+        '
+        'Label53
+        '
+        Me.Label53.Location = New System.Drawing.Point(638, 913)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(120, 20)
+        Me.Label53.TabIndex = 124
+        Me.Label53.Text = "Label53"
         '
         'GroupBox8
         '
-        Me.GroupBox8.Controls.Add(Me.Label55)
-        Me.GroupBox8.Controls.Add(Me.Label56)
-        Me.GroupBox8.Location = New System.Drawing.Point(544, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox8.TabIndex = 111
+        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.TabIndex = 125
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
+        'Label54
+        '
+        Me.Label54.Location = New System.Drawing.Point(764, 913)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(120, 20)
+        Me.Label54.TabIndex = 126
+        Me.Label54.Text = "Label54"
+        '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(8, 20)
+        Me.Label55.Location = New System.Drawing.Point(8, 939)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 0
+        Me.Label55.TabIndex = 127
         Me.Label55.Text = "Label55"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(134, 20)
+        Me.Label56.Location = New System.Drawing.Point(134, 939)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 1
+        Me.Label56.TabIndex = 128
         Me.Label56.Text = "Label56"
-        '
-        'Label54
-        '
-        Me.Label54.Location = New System.Drawing.Point(134, 887)
-        Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 112
-        Me.Label54.Text = "Label54"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(260, 887)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(260, 939)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 113
+        Me.DateTimePicker1.TabIndex = 129
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(416, 887)
+        Me.Label90.Location = New System.Drawing.Point(416, 939)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 114
+        Me.Label90.TabIndex = 130
         Me.Label90.Text = "Label90"
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(542, 887)
+        Me.Label77.Location = New System.Drawing.Point(542, 939)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
-        Me.Label77.TabIndex = 115
+        Me.Label77.TabIndex = 131
         Me.Label77.Text = "Label77"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(668, 887)
+        Me.TextBox8.Location = New System.Drawing.Point(668, 939)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 116
+        Me.TextBox8.TabIndex = 132
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(812, 8)
+        Me.GroupBox23.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 117
+        Me.GroupBox23.TabIndex = 133
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -1464,64 +1448,64 @@ Partial Class Form3
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(824, 887)
+        Me.Button51.Location = New System.Drawing.Point(824, 939)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 118
+        Me.Button51.TabIndex = 134
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(8, 919)
+        Me.Label218.Location = New System.Drawing.Point(8, 971)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 119
+        Me.Label218.TabIndex = 135
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(134, 919)
+        Me.Label186.Location = New System.Drawing.Point(134, 971)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 120
+        Me.Label186.TabIndex = 136
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(260, 919)
+        Me.Label185.Location = New System.Drawing.Point(260, 971)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 121
+        Me.Label185.TabIndex = 137
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(386, 919)
+        Me.Label191.Location = New System.Drawing.Point(386, 971)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 122
+        Me.Label191.TabIndex = 138
         Me.Label191.Text = "Label191"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(512, 919)
+        Me.ComboBox19.Location = New System.Drawing.Point(512, 971)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 123
+        Me.ComboBox19.TabIndex = 139
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(668, 919)
+        Me.PictureBox1.Location = New System.Drawing.Point(668, 971)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 124
+        Me.PictureBox1.TabIndex = 140
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(774, 919)
+        Me.Label83.Location = New System.Drawing.Point(774, 971)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 125
+        Me.Label83.TabIndex = 141
         Me.Label83.Text = "Label83"
         '
         'ToolTip1
@@ -1548,6 +1532,7 @@ Partial Class Form3
         Me.Controls.Add(Me.GroupBox23)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.Label73)
@@ -1559,8 +1544,10 @@ Partial Class Form3
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.Label39)
+        Me.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.Label59)
         Me.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.ListBox7)
@@ -1575,6 +1562,7 @@ Partial Class Form3
         Me.Controls.Add(Me.Label69)
         Me.Controls.Add(Me.Label70)
         Me.Controls.Add(Me.Label71)
+        Me.Controls.Add(Me.Label72)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
@@ -1620,6 +1608,9 @@ Partial Class Form3
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label20)
         Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label29)
+        Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.Label33)
@@ -1630,12 +1621,14 @@ Partial Class Form3
         Me.Controls.Add(Me.TextBox3)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label17)
         Me.Controls.Add(Me.PictureBox2)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.Label19)
         Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.DataGrid1)
         Me.Controls.Add(Me.Label37)
@@ -1643,10 +1636,17 @@ Partial Class Form3
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.Label45)
+        Me.Controls.Add(Me.Label46)
+        Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label49)
+        Me.Controls.Add(Me.Label50)
+        Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Label52)
+        Me.Controls.Add(Me.Label53)
         Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label55)
+        Me.Controls.Add(Me.Label56)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.Label77)

@@ -105,9 +105,9 @@ Partial Class Form56
         Me.Label117 = New System.Windows.Forms.Label()
         Me.Label118 = New System.Windows.Forms.Label()
         Me.GroupBox14 = New System.Windows.Forms.GroupBox()
-        Me.Label119 = New System.Windows.Forms.Label()
         Me.TextBox11 = New System.Windows.Forms.TextBox()
         Me.ListBox7 = New System.Windows.Forms.ListBox()
+        Me.Label119 = New System.Windows.Forms.Label()
         Me.Label120 = New System.Windows.Forms.Label()
         Me.Label121 = New System.Windows.Forms.Label()
         Me.Button11 = New System.Windows.Forms.Button()
@@ -116,9 +116,9 @@ Partial Class Form56
         Me.ListBox8 = New System.Windows.Forms.ListBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label84 = New System.Windows.Forms.Label()
         Me.Label85 = New System.Windows.Forms.Label()
         Me.Button2 = New System.Windows.Forms.Button()
@@ -163,16 +163,16 @@ Partial Class Form56
         Me.Label144 = New System.Windows.Forms.Label()
         Me.Label145 = New System.Windows.Forms.Label()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
+        Me.Label71 = New System.Windows.Forms.Label()
         Me.Label69 = New System.Windows.Forms.Label()
         Me.Label70 = New System.Windows.Forms.Label()
-        Me.Label71 = New System.Windows.Forms.Label()
         Me.Label72 = New System.Windows.Forms.Label()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label78 = New System.Windows.Forms.Label()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.Button9 = New System.Windows.Forms.Button()
+        Me.Label78 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
         Me.TextBox7 = New System.Windows.Forms.TextBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -182,9 +182,9 @@ Partial Class Form56
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.GroupBox9 = New System.Windows.Forms.GroupBox()
-        Me.Label83 = New System.Windows.Forms.Label()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
+        Me.Label83 = New System.Windows.Forms.Label()
         Me.Label90 = New System.Windows.Forms.Label()
         Me.Label91 = New System.Windows.Forms.Label()
         Me.Button4 = New System.Windows.Forms.Button()
@@ -195,10 +195,10 @@ Partial Class Form56
         Me.Label93 = New System.Windows.Forms.Label()
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
-        Me.Label95 = New System.Windows.Forms.Label()
-        Me.Label96 = New System.Windows.Forms.Label()
         Me.Label97 = New System.Windows.Forms.Label()
         Me.Button7 = New System.Windows.Forms.Button()
+        Me.Label95 = New System.Windows.Forms.Label()
+        Me.Label96 = New System.Windows.Forms.Label()
         Me.Label98 = New System.Windows.Forms.Label()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.ListBox5 = New System.Windows.Forms.ListBox()
@@ -567,68 +567,67 @@ Partial Class Form56
         'GroupBox14
         '
         Me.GroupBox14.Controls.Add(Me.ListBox7)
-        Me.GroupBox14.Controls.Add(Me.Label119)
         Me.GroupBox14.Controls.Add(Me.TextBox11)
         Me.GroupBox14.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox14.Name = "GroupBox14"
-        Me.GroupBox14.Size = New System.Drawing.Size(292, 48)
+        Me.GroupBox14.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox14.TabIndex = 28
         Me.GroupBox14.Text = "GroupBox14"
         Me.GroupBox14.Visible = False
         '
-        'Label119
-        '
-        Me.Label119.Location = New System.Drawing.Point(8, 20)
-        Me.Label119.Name = "Label119"
-        Me.Label119.Size = New System.Drawing.Size(120, 20)
-        Me.Label119.TabIndex = 0
-        Me.Label119.Text = "Label119"
-        '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox11.Location = New System.Drawing.Point(8, 20)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox11.TabIndex = 1
+        Me.TextBox11.TabIndex = 0
         '
         'ListBox7
         '
         Me.ListBox7.Location = New System.Drawing.Point(8, 20)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 2
+        Me.ListBox7.TabIndex = 1
         Me.ListBox7.Visible = False
+        '
+        'Label119
+        '
+        Me.Label119.Location = New System.Drawing.Point(386, 498)
+        Me.Label119.Name = "Label119"
+        Me.Label119.Size = New System.Drawing.Size(120, 20)
+        Me.Label119.TabIndex = 29
+        Me.Label119.Text = "Label119"
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(386, 498)
+        Me.Label120.Location = New System.Drawing.Point(512, 498)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
-        Me.Label120.TabIndex = 29
+        Me.Label120.TabIndex = 30
         Me.Label120.Text = "Label120"
         '
         'Label121
         '
-        Me.Label121.Location = New System.Drawing.Point(512, 498)
+        Me.Label121.Location = New System.Drawing.Point(638, 498)
         Me.Label121.Name = "Label121"
         Me.Label121.Size = New System.Drawing.Size(120, 20)
-        Me.Label121.TabIndex = 30
+        Me.Label121.TabIndex = 31
         Me.Label121.Text = "Label121"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(638, 498)
+        Me.Button11.Location = New System.Drawing.Point(764, 498)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 31
+        Me.Button11.TabIndex = 32
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(744, 498)
+        Me.Button12.Location = New System.Drawing.Point(870, 498)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 32
+        Me.Button12.TabIndex = 33
         Me.Button12.Text = "Button12"
         '
         'ComboBox1
@@ -636,118 +635,117 @@ Partial Class Form56
         Me.ComboBox1.Location = New System.Drawing.Point(8, 530)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 33
+        Me.ComboBox1.TabIndex = 34
         '
         'ListBox8
         '
         Me.ListBox8.Location = New System.Drawing.Point(164, 530)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 34
+        Me.ListBox8.TabIndex = 35
         '
         'CheckBox2
         '
         Me.CheckBox2.Location = New System.Drawing.Point(370, 530)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 35
+        Me.CheckBox2.TabIndex = 36
         Me.CheckBox2.Text = "CheckBox2"
         '
         'GroupBox8
         '
         Me.GroupBox8.Controls.Add(Me.ListBox3)
-        Me.GroupBox8.Controls.Add(Me.Label81)
         Me.GroupBox8.Controls.Add(Me.TextBox10)
-        Me.GroupBox8.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(592, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(292, 48)
-        Me.GroupBox8.TabIndex = 36
+        Me.GroupBox8.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox8.TabIndex = 37
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 20)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(134, 40)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 40)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox3.TabIndex = 2
+        Me.ListBox3.TabIndex = 1
         Me.ListBox3.Visible = False
+        '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(516, 530)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 38
+        Me.Label81.Text = "Label81"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(516, 530)
+        Me.Label84.Location = New System.Drawing.Point(642, 530)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
-        Me.Label84.TabIndex = 37
+        Me.Label84.TabIndex = 39
         Me.Label84.Text = "Label84"
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(642, 530)
+        Me.Label85.Location = New System.Drawing.Point(768, 530)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 38
+        Me.Label85.TabIndex = 40
         Me.Label85.Text = "Label85"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(768, 530)
+        Me.Button2.Location = New System.Drawing.Point(8, 631)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 39
+        Me.Button2.TabIndex = 41
         Me.Button2.Text = "Button2"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(874, 530)
+        Me.Button1.Location = New System.Drawing.Point(114, 631)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 40
+        Me.Button1.TabIndex = 42
         Me.Button1.Text = "Button1"
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(8, 631)
+        Me.ComboBox4.Location = New System.Drawing.Point(220, 631)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 41
+        Me.ComboBox4.TabIndex = 43
         '
         'ListBox9
         '
-        Me.ListBox9.Location = New System.Drawing.Point(164, 631)
+        Me.ListBox9.Location = New System.Drawing.Point(376, 631)
         Me.ListBox9.Name = "ListBox9"
         Me.ListBox9.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox9.TabIndex = 42
+        Me.ListBox9.TabIndex = 44
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(370, 631)
+        Me.Label104.Location = New System.Drawing.Point(582, 631)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
-        Me.Label104.TabIndex = 43
+        Me.Label104.TabIndex = 45
         Me.Label104.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(496, 631)
+        Me.Label8.Location = New System.Drawing.Point(708, 631)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 44
+        Me.Label8.TabIndex = 46
         Me.Label8.Text = "Label8"
         '
         'DataGrid1
@@ -755,14 +753,14 @@ Partial Class Form56
         Me.DataGrid1.Location = New System.Drawing.Point(8, 732)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 45
+        Me.DataGrid1.TabIndex = 47
         '
         'Label10
         '
         Me.Label10.Location = New System.Drawing.Point(774, 732)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 46
+        Me.Label10.TabIndex = 48
         Me.Label10.Text = "Label10"
         '
         'Label9
@@ -770,15 +768,15 @@ Partial Class Form56
         Me.Label9.Location = New System.Drawing.Point(8, 938)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 47
+        Me.Label9.TabIndex = 49
         Me.Label9.Text = ""
         '
         'GroupBox12
         '
-        Me.GroupBox12.Location = New System.Drawing.Point(306, 8)
+        Me.GroupBox12.Location = New System.Drawing.Point(764, 8)
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox12.TabIndex = 48
+        Me.GroupBox12.TabIndex = 50
         Me.GroupBox12.Text = "GroupBox12"
         Me.GroupBox12.Visible = False
         '
@@ -787,14 +785,14 @@ Partial Class Form56
         Me.TextBox4.Location = New System.Drawing.Point(134, 938)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 49
+        Me.TextBox4.TabIndex = 51
         '
         'Label125
         '
         Me.Label125.Location = New System.Drawing.Point(290, 938)
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
-        Me.Label125.TabIndex = 50
+        Me.Label125.TabIndex = 52
         Me.Label125.Text = ""
         '
         'GroupBox16
@@ -802,7 +800,7 @@ Partial Class Form56
         Me.GroupBox16.Location = New System.Drawing.Point(416, 938)
         Me.GroupBox16.Name = "GroupBox16"
         Me.GroupBox16.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox16.TabIndex = 51
+        Me.GroupBox16.TabIndex = 53
         Me.GroupBox16.Text = "GroupBox16"
         '
         'Label128
@@ -810,7 +808,7 @@ Partial Class Form56
         Me.Label128.Location = New System.Drawing.Point(622, 938)
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New System.Drawing.Size(120, 20)
-        Me.Label128.TabIndex = 52
+        Me.Label128.TabIndex = 54
         Me.Label128.Text = "Label128"
         '
         'Label129
@@ -818,7 +816,7 @@ Partial Class Form56
         Me.Label129.Location = New System.Drawing.Point(748, 938)
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New System.Drawing.Size(120, 20)
-        Me.Label129.TabIndex = 53
+        Me.Label129.TabIndex = 55
         Me.Label129.Text = "Label129"
         '
         'Label130
@@ -826,7 +824,7 @@ Partial Class Form56
         Me.Label130.Location = New System.Drawing.Point(8, 1004)
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New System.Drawing.Size(120, 20)
-        Me.Label130.TabIndex = 54
+        Me.Label130.TabIndex = 56
         Me.Label130.Text = ""
         '
         'Label131
@@ -834,7 +832,7 @@ Partial Class Form56
         Me.Label131.Location = New System.Drawing.Point(134, 1004)
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
-        Me.Label131.TabIndex = 55
+        Me.Label131.TabIndex = 57
         Me.Label131.Text = "Label131"
         '
         'Label132
@@ -842,7 +840,7 @@ Partial Class Form56
         Me.Label132.Location = New System.Drawing.Point(260, 1004)
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New System.Drawing.Size(120, 20)
-        Me.Label132.TabIndex = 56
+        Me.Label132.TabIndex = 58
         Me.Label132.Text = ""
         '
         'TextBox13
@@ -850,14 +848,14 @@ Partial Class Form56
         Me.TextBox13.Location = New System.Drawing.Point(386, 1004)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox13.TabIndex = 57
+        Me.TextBox13.TabIndex = 59
         '
         'Label133
         '
         Me.Label133.Location = New System.Drawing.Point(542, 1004)
         Me.Label133.Name = "Label133"
         Me.Label133.Size = New System.Drawing.Size(120, 20)
-        Me.Label133.TabIndex = 58
+        Me.Label133.TabIndex = 60
         Me.Label133.Text = ""
         '
         'Label136
@@ -865,7 +863,7 @@ Partial Class Form56
         Me.Label136.Location = New System.Drawing.Point(668, 1004)
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
-        Me.Label136.TabIndex = 59
+        Me.Label136.TabIndex = 61
         Me.Label136.Text = "Label136"
         '
         'TextBox14
@@ -873,14 +871,14 @@ Partial Class Form56
         Me.TextBox14.Location = New System.Drawing.Point(794, 1004)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox14.TabIndex = 60
+        Me.TextBox14.TabIndex = 62
         '
         'Label137
         '
         Me.Label137.Location = New System.Drawing.Point(8, 1030)
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(120, 20)
-        Me.Label137.TabIndex = 61
+        Me.Label137.TabIndex = 63
         Me.Label137.Text = ""
         '
         'Label138
@@ -888,7 +886,7 @@ Partial Class Form56
         Me.Label138.Location = New System.Drawing.Point(134, 1030)
         Me.Label138.Name = "Label138"
         Me.Label138.Size = New System.Drawing.Size(120, 20)
-        Me.Label138.TabIndex = 62
+        Me.Label138.TabIndex = 64
         Me.Label138.Text = "Label138"
         '
         'ListBox11
@@ -896,7 +894,7 @@ Partial Class Form56
         Me.ListBox11.Location = New System.Drawing.Point(386, 1024)
         Me.ListBox11.Name = "ListBox11"
         Me.ListBox11.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox11.TabIndex = 63
+        Me.ListBox11.TabIndex = 65
         Me.ListBox11.Visible = False
         '
         'ListBox12
@@ -904,7 +902,7 @@ Partial Class Form56
         Me.ListBox12.Location = New System.Drawing.Point(794, 1024)
         Me.ListBox12.Name = "ListBox12"
         Me.ListBox12.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox12.TabIndex = 64
+        Me.ListBox12.TabIndex = 66
         Me.ListBox12.Visible = False
         '
         'Label140
@@ -912,7 +910,7 @@ Partial Class Form56
         Me.Label140.Location = New System.Drawing.Point(260, 1030)
         Me.Label140.Name = "Label140"
         Me.Label140.Size = New System.Drawing.Size(120, 20)
-        Me.Label140.TabIndex = 65
+        Me.Label140.TabIndex = 67
         Me.Label140.Text = "Label140"
         '
         'GroupBox17
@@ -920,7 +918,7 @@ Partial Class Form56
         Me.GroupBox17.Location = New System.Drawing.Point(386, 1030)
         Me.GroupBox17.Name = "GroupBox17"
         Me.GroupBox17.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox17.TabIndex = 66
+        Me.GroupBox17.TabIndex = 68
         Me.GroupBox17.Text = "GroupBox17"
         '
         'Label68
@@ -928,7 +926,7 @@ Partial Class Form56
         Me.Label68.Location = New System.Drawing.Point(592, 1030)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 67
+        Me.Label68.TabIndex = 69
         Me.Label68.Text = "Label68"
         '
         'Label141
@@ -936,7 +934,7 @@ Partial Class Form56
         Me.Label141.Location = New System.Drawing.Point(718, 1030)
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New System.Drawing.Size(120, 20)
-        Me.Label141.TabIndex = 68
+        Me.Label141.TabIndex = 70
         Me.Label141.Text = ""
         '
         'Label143
@@ -944,7 +942,7 @@ Partial Class Form56
         Me.Label143.Location = New System.Drawing.Point(844, 1030)
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New System.Drawing.Size(120, 20)
-        Me.Label143.TabIndex = 69
+        Me.Label143.TabIndex = 71
         Me.Label143.Text = "Label143"
         '
         'GroupBox15
@@ -952,10 +950,10 @@ Partial Class Form56
         Me.GroupBox15.Controls.Add(Me.ListBox10)
         Me.GroupBox15.Controls.Add(Me.Label122)
         Me.GroupBox15.Controls.Add(Me.TextBox12)
-        Me.GroupBox15.Location = New System.Drawing.Point(512, 8)
+        Me.GroupBox15.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox15.Name = "GroupBox15"
         Me.GroupBox15.Size = New System.Drawing.Size(342, 149)
-        Me.GroupBox15.TabIndex = 70
+        Me.GroupBox15.TabIndex = 72
         Me.GroupBox15.Text = "GroupBox15"
         Me.GroupBox15.Visible = False
         '
@@ -986,7 +984,7 @@ Partial Class Form56
         Me.Label123.Location = New System.Drawing.Point(8, 1096)
         Me.Label123.Name = "Label123"
         Me.Label123.Size = New System.Drawing.Size(120, 20)
-        Me.Label123.TabIndex = 71
+        Me.Label123.TabIndex = 73
         Me.Label123.Text = "Label123"
         '
         'Label124
@@ -994,7 +992,7 @@ Partial Class Form56
         Me.Label124.Location = New System.Drawing.Point(134, 1096)
         Me.Label124.Name = "Label124"
         Me.Label124.Size = New System.Drawing.Size(120, 20)
-        Me.Label124.TabIndex = 72
+        Me.Label124.TabIndex = 74
         Me.Label124.Text = "Label124"
         '
         'Button13
@@ -1002,7 +1000,7 @@ Partial Class Form56
         Me.Button13.Location = New System.Drawing.Point(260, 1096)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 73
+        Me.Button13.TabIndex = 75
         Me.Button13.Text = "Button13"
         '
         'Button14
@@ -1010,7 +1008,7 @@ Partial Class Form56
         Me.Button14.Location = New System.Drawing.Point(366, 1096)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 74
+        Me.Button14.TabIndex = 76
         Me.Button14.Text = "Button14"
         '
         'Label144
@@ -1018,7 +1016,7 @@ Partial Class Form56
         Me.Label144.Location = New System.Drawing.Point(472, 1096)
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(120, 20)
-        Me.Label144.TabIndex = 75
+        Me.Label144.TabIndex = 77
         Me.Label144.Text = ""
         '
         'Label145
@@ -1026,128 +1024,125 @@ Partial Class Form56
         Me.Label145.Location = New System.Drawing.Point(598, 1096)
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New System.Drawing.Size(120, 20)
-        Me.Label145.TabIndex = 76
+        Me.Label145.TabIndex = 78
         Me.Label145.Text = "Label145"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label69)
-        Me.GroupBox4.Controls.Add(Me.Label70)
         Me.GroupBox4.Controls.Add(Me.Label71)
-        Me.GroupBox4.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox4.Location = New System.Drawing.Point(356, 8)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox4.TabIndex = 77
+        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox4.TabIndex = 79
         Me.GroupBox4.Text = "GroupBox4"
         Me.GroupBox4.Visible = False
         '
+        'Label71
+        '
+        Me.Label71.Location = New System.Drawing.Point(8, 20)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(120, 20)
+        Me.Label71.TabIndex = 0
+        Me.Label71.Text = "Label71"
+        '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(8, 20)
+        Me.Label69.Location = New System.Drawing.Point(724, 1096)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 0
+        Me.Label69.TabIndex = 80
         Me.Label69.Text = "Label69"
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(134, 20)
+        Me.Label70.Location = New System.Drawing.Point(850, 1096)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 1
+        Me.Label70.TabIndex = 81
         Me.Label70.Text = "Label70"
-        '
-        'Label71
-        '
-        Me.Label71.Location = New System.Drawing.Point(8, 46)
-        Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 2
-        Me.Label71.Text = "Label71"
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(724, 1096)
+        Me.Label72.Location = New System.Drawing.Point(8, 1128)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 78
+        Me.Label72.TabIndex = 82
         Me.Label72.Text = "Label72"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(850, 1096)
+        Me.Button6.Location = New System.Drawing.Point(134, 1128)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 79
+        Me.Button6.TabIndex = 83
         Me.Button6.Text = "Button6"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(8, 1128)
+        Me.Button5.Location = New System.Drawing.Point(240, 1128)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 80
+        Me.Button5.TabIndex = 84
         Me.Button5.Text = "Button5"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label78)
         Me.GroupBox5.Controls.Add(Me.Label79)
         Me.GroupBox5.Controls.Add(Me.Button9)
-        Me.GroupBox5.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(498, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 80)
-        Me.GroupBox5.TabIndex = 81
+        Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox5.TabIndex = 85
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label78
-        '
-        Me.Label78.Location = New System.Drawing.Point(8, 20)
-        Me.Label78.Name = "Label78"
-        Me.Label78.Size = New System.Drawing.Size(120, 20)
-        Me.Label78.TabIndex = 0
-        Me.Label78.Text = "Label78"
-        '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(134, 20)
+        Me.Label79.Location = New System.Drawing.Point(8, 20)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
-        Me.Label79.TabIndex = 1
+        Me.Label79.TabIndex = 0
         Me.Label79.Text = ""
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(8, 46)
+        Me.Button9.Location = New System.Drawing.Point(134, 20)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 2
+        Me.Button9.TabIndex = 1
         Me.Button9.Text = "Button9"
+        '
+        'Label78
+        '
+        Me.Label78.Location = New System.Drawing.Point(346, 1128)
+        Me.Label78.Name = "Label78"
+        Me.Label78.Size = New System.Drawing.Size(120, 20)
+        Me.Label78.TabIndex = 86
+        Me.Label78.Text = "Label78"
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(114, 1128)
+        Me.Label80.Location = New System.Drawing.Point(472, 1128)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 82
+        Me.Label80.TabIndex = 87
         Me.Label80.Text = "Label80"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(240, 1128)
+        Me.TextBox7.Location = New System.Drawing.Point(598, 1128)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 83
+        Me.TextBox7.TabIndex = 88
         '
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.Label82)
         Me.Panel1.Controls.Add(Me.Label58)
-        Me.Panel1.Location = New System.Drawing.Point(544, 8)
+        Me.Panel1.Location = New System.Drawing.Point(8, 8)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(258, 32)
-        Me.Panel1.TabIndex = 84
+        Me.Panel1.TabIndex = 89
         Me.Panel1.Visible = False
         '
         'Label82
@@ -1168,992 +1163,989 @@ Partial Class Form56
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(396, 1128)
+        Me.ComboBox3.Location = New System.Drawing.Point(754, 1128)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 85
+        Me.ComboBox3.TabIndex = 90
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(552, 1128)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 1160)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 86
+        Me.ComboBox2.TabIndex = 91
         '
         'GroupBox6
         '
-        Me.GroupBox6.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(272, 8)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox6.TabIndex = 87
+        Me.GroupBox6.TabIndex = 92
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
         'GroupBox9
         '
-        Me.GroupBox9.Controls.Add(Me.Label83)
         Me.GroupBox9.Controls.Add(Me.TextBox8)
         Me.GroupBox9.Controls.Add(Me.ListBox4)
-        Me.GroupBox9.Location = New System.Drawing.Point(214, 8)
+        Me.GroupBox9.Location = New System.Drawing.Point(478, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(292, 149)
-        Me.GroupBox9.TabIndex = 88
+        Me.GroupBox9.Size = New System.Drawing.Size(216, 149)
+        Me.GroupBox9.TabIndex = 93
         Me.GroupBox9.Text = "GroupBox9"
         Me.GroupBox9.Visible = False
         '
-        'Label83
-        '
-        Me.Label83.Location = New System.Drawing.Point(8, 20)
-        Me.Label83.Name = "Label83"
-        Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 0
-        Me.Label83.Text = "Label83"
-        '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox8.Location = New System.Drawing.Point(8, 20)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 1
+        Me.TextBox8.TabIndex = 0
         '
         'ListBox4
         '
         Me.ListBox4.Location = New System.Drawing.Point(8, 46)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 2
+        Me.ListBox4.TabIndex = 1
+        '
+        'Label83
+        '
+        Me.Label83.Location = New System.Drawing.Point(164, 1160)
+        Me.Label83.Name = "Label83"
+        Me.Label83.Size = New System.Drawing.Size(120, 20)
+        Me.Label83.TabIndex = 94
+        Me.Label83.Text = "Label83"
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(708, 1128)
+        Me.Label90.Location = New System.Drawing.Point(290, 1160)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 89
+        Me.Label90.TabIndex = 95
         Me.Label90.Text = "Label90"
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(834, 1128)
+        Me.Label91.Location = New System.Drawing.Point(416, 1160)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
-        Me.Label91.TabIndex = 90
+        Me.Label91.TabIndex = 96
         Me.Label91.Text = "Label91"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(8, 1160)
+        Me.Button4.Location = New System.Drawing.Point(542, 1160)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 91
+        Me.Button4.TabIndex = 97
         Me.Button4.Text = "Button4"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(114, 1160)
+        Me.Button3.Location = New System.Drawing.Point(648, 1160)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 92
+        Me.Button3.TabIndex = 98
         Me.Button3.Text = "Button3"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(220, 1160)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(754, 1160)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 93
+        Me.DomainUpDown1.TabIndex = 99
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(346, 1160)
+        Me.Label94.Location = New System.Drawing.Point(8, 1192)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 94
+        Me.Label94.TabIndex = 100
         Me.Label94.Text = "Label94"
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(472, 1160)
+        Me.Label92.Location = New System.Drawing.Point(134, 1192)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
-        Me.Label92.TabIndex = 95
+        Me.Label92.TabIndex = 101
         Me.Label92.Text = ""
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(598, 1160)
+        Me.Label93.Location = New System.Drawing.Point(260, 1192)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
-        Me.Label93.TabIndex = 96
+        Me.Label93.TabIndex = 102
         Me.Label93.Text = "Label93"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 1160)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(386, 1192)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 97
+        Me.DateTimePicker1.TabIndex = 103
         '
         'GroupBox10
         '
-        Me.GroupBox10.Controls.Add(Me.Label95)
-        Me.GroupBox10.Controls.Add(Me.Label96)
         Me.GroupBox10.Controls.Add(Me.Label97)
         Me.GroupBox10.Controls.Add(Me.Button7)
-        Me.GroupBox10.Location = New System.Drawing.Point(512, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(700, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(262, 80)
-        Me.GroupBox10.TabIndex = 98
+        Me.GroupBox10.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox10.TabIndex = 104
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
-        'Label95
-        '
-        Me.Label95.Location = New System.Drawing.Point(8, 20)
-        Me.Label95.Name = "Label95"
-        Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 0
-        Me.Label95.Text = "Label95"
-        '
-        'Label96
-        '
-        Me.Label96.Location = New System.Drawing.Point(134, 20)
-        Me.Label96.Name = "Label96"
-        Me.Label96.Size = New System.Drawing.Size(120, 20)
-        Me.Label96.TabIndex = 1
-        Me.Label96.Text = "Label96"
-        '
         'Label97
         '
-        Me.Label97.Location = New System.Drawing.Point(8, 46)
+        Me.Label97.Location = New System.Drawing.Point(8, 20)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
-        Me.Label97.TabIndex = 2
+        Me.Label97.TabIndex = 0
         Me.Label97.Text = "Label97"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(134, 46)
+        Me.Button7.Location = New System.Drawing.Point(134, 20)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 3
+        Me.Button7.TabIndex = 1
         Me.Button7.Text = "Button7"
+        '
+        'Label95
+        '
+        Me.Label95.Location = New System.Drawing.Point(542, 1192)
+        Me.Label95.Name = "Label95"
+        Me.Label95.Size = New System.Drawing.Size(120, 20)
+        Me.Label95.TabIndex = 105
+        Me.Label95.Text = "Label95"
+        '
+        'Label96
+        '
+        Me.Label96.Location = New System.Drawing.Point(668, 1192)
+        Me.Label96.Name = "Label96"
+        Me.Label96.Size = New System.Drawing.Size(120, 20)
+        Me.Label96.TabIndex = 106
+        Me.Label96.Text = "Label96"
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(8, 1192)
+        Me.Label98.Location = New System.Drawing.Point(794, 1192)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 99
+        Me.Label98.TabIndex = 107
         Me.Label98.Text = "Label98"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(134, 1192)
+        Me.Button8.Location = New System.Drawing.Point(8, 1218)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 100
+        Me.Button8.TabIndex = 108
         Me.Button8.Text = "Button8"
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(240, 1192)
+        Me.ListBox5.Location = New System.Drawing.Point(114, 1218)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 101
+        Me.ListBox5.TabIndex = 109
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(446, 1192)
+        Me.TextBox9.Location = New System.Drawing.Point(320, 1218)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 102
+        Me.TextBox9.TabIndex = 110
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(446, 1212)
+        Me.ListBox6.Location = New System.Drawing.Point(320, 1238)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox6.TabIndex = 103
+        Me.ListBox6.TabIndex = 111
         Me.ListBox6.Visible = False
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(602, 1192)
+        Me.Label100.Location = New System.Drawing.Point(476, 1218)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
-        Me.Label100.TabIndex = 104
+        Me.Label100.TabIndex = 112
         Me.Label100.Text = ""
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(728, 1192)
+        Me.Label77.Location = New System.Drawing.Point(602, 1218)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
-        Me.Label77.TabIndex = 105
+        Me.Label77.TabIndex = 113
         Me.Label77.Text = ""
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(854, 1192)
+        Me.Label75.Location = New System.Drawing.Point(728, 1218)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
-        Me.Label75.TabIndex = 106
+        Me.Label75.TabIndex = 114
         Me.Label75.Text = "Label75"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(8, 1293)
+        Me.Label73.Location = New System.Drawing.Point(854, 1218)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 107
+        Me.Label73.TabIndex = 115
         Me.Label73.Text = "Label73"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(134, 1293)
+        Me.PictureBox1.Location = New System.Drawing.Point(8, 1319)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 108
+        Me.PictureBox1.TabIndex = 116
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(240, 1293)
+        Me.Label74.Location = New System.Drawing.Point(114, 1319)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 109
+        Me.Label74.TabIndex = 117
         Me.Label74.Text = "Label74"
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(366, 1293)
+        Me.PictureBox2.Location = New System.Drawing.Point(240, 1319)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 110
+        Me.PictureBox2.TabIndex = 118
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(472, 1293)
+        Me.Label37.Location = New System.Drawing.Point(346, 1319)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 111
+        Me.Label37.TabIndex = 119
         Me.Label37.Text = ""
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(598, 1293)
+        Me.Label38.Location = New System.Drawing.Point(472, 1319)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 112
+        Me.Label38.TabIndex = 120
         Me.Label38.Text = ""
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(724, 1293)
+        Me.Label76.Location = New System.Drawing.Point(598, 1319)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
-        Me.Label76.TabIndex = 113
+        Me.Label76.TabIndex = 121
         Me.Label76.Text = "Label76"
         '
         'TreeView1
         '
-        Me.TreeView1.Location = New System.Drawing.Point(8, 1379)
+        Me.TreeView1.Location = New System.Drawing.Point(724, 1319)
         Me.TreeView1.Name = "TreeView1"
         Me.TreeView1.Size = New System.Drawing.Size(250, 250)
-        Me.TreeView1.TabIndex = 114
+        Me.TreeView1.TabIndex = 122
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(264, 1379)
+        Me.Label31.Location = New System.Drawing.Point(8, 1575)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 115
+        Me.Label31.TabIndex = 123
         Me.Label31.Text = "Label31"
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(390, 1379)
+        Me.Label30.Location = New System.Drawing.Point(134, 1575)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 116
+        Me.Label30.TabIndex = 124
         Me.Label30.Text = "Label30"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(516, 1379)
+        Me.Label29.Location = New System.Drawing.Point(260, 1575)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 117
+        Me.Label29.TabIndex = 125
         Me.Label29.Text = "Label29"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(642, 1379)
+        Me.Label32.Location = New System.Drawing.Point(386, 1575)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 118
+        Me.Label32.TabIndex = 126
         Me.Label32.Text = "Label32"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(768, 1379)
+        Me.Label33.Location = New System.Drawing.Point(512, 1575)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 119
+        Me.Label33.TabIndex = 127
         Me.Label33.Text = "Label33"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(8, 1635)
+        Me.Label53.Location = New System.Drawing.Point(638, 1575)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 120
+        Me.Label53.TabIndex = 128
         Me.Label53.Text = "Label53"
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(134, 1635)
+        Me.Label50.Location = New System.Drawing.Point(764, 1575)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 121
+        Me.Label50.TabIndex = 129
         Me.Label50.Text = "Label50"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(260, 1635)
+        Me.Label51.Location = New System.Drawing.Point(8, 1601)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 122
+        Me.Label51.TabIndex = 130
         Me.Label51.Text = "Label51"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(386, 1635)
+        Me.Label52.Location = New System.Drawing.Point(134, 1601)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 123
+        Me.Label52.TabIndex = 131
         Me.Label52.Text = "Label52"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(512, 1635)
+        Me.Label47.Location = New System.Drawing.Point(260, 1601)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 124
+        Me.Label47.TabIndex = 132
         Me.Label47.Text = "Label47"
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(638, 1635)
+        Me.Label49.Location = New System.Drawing.Point(386, 1601)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 125
+        Me.Label49.TabIndex = 133
         Me.Label49.Text = "Label49"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(764, 1635)
+        Me.Label34.Location = New System.Drawing.Point(512, 1601)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 126
+        Me.Label34.TabIndex = 134
         Me.Label34.Text = "Label34"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Location = New System.Drawing.Point(780, 8)
+        Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox7.TabIndex = 127
+        Me.GroupBox7.TabIndex = 135
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
         'Label127
         '
-        Me.Label127.Location = New System.Drawing.Point(8, 1661)
+        Me.Label127.Location = New System.Drawing.Point(638, 1601)
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
-        Me.Label127.TabIndex = 128
+        Me.Label127.TabIndex = 136
         Me.Label127.Text = "Label127"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(134, 1661)
+        Me.Label22.Location = New System.Drawing.Point(764, 1601)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 129
+        Me.Label22.TabIndex = 137
         Me.Label22.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(260, 1661)
+        Me.Label5.Location = New System.Drawing.Point(8, 1627)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 130
+        Me.Label5.TabIndex = 138
         Me.Label5.Text = "Label5"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(386, 1661)
+        Me.TextBox3.Location = New System.Drawing.Point(134, 1627)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 131
+        Me.TextBox3.TabIndex = 139
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(542, 1661)
+        Me.Label3.Location = New System.Drawing.Point(290, 1627)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 132
+        Me.Label3.TabIndex = 140
         Me.Label3.Text = "Label3"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(668, 1661)
+        Me.TextBox2.Location = New System.Drawing.Point(416, 1627)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 133
+        Me.TextBox2.TabIndex = 141
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(824, 1661)
+        Me.Label2.Location = New System.Drawing.Point(572, 1627)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 134
+        Me.Label2.TabIndex = 142
         Me.Label2.Text = "Label2"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 1687)
+        Me.TextBox1.Location = New System.Drawing.Point(698, 1627)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 135
+        Me.TextBox1.TabIndex = 143
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(164, 1687)
+        Me.Label1.Location = New System.Drawing.Point(854, 1627)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 136
+        Me.Label1.TabIndex = 144
         Me.Label1.Text = "Label1"
         '
         'Label134
         '
-        Me.Label134.Location = New System.Drawing.Point(290, 1687)
+        Me.Label134.Location = New System.Drawing.Point(8, 1653)
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
-        Me.Label134.TabIndex = 137
+        Me.Label134.TabIndex = 145
         Me.Label134.Text = "Label134"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(386, 1681)
+        Me.ListBox1.Location = New System.Drawing.Point(134, 1647)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox1.TabIndex = 138
+        Me.ListBox1.TabIndex = 146
         Me.ListBox1.Visible = False
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(8, 1733)
+        Me.ListBox2.Location = New System.Drawing.Point(638, 1673)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 139
+        Me.ListBox2.TabIndex = 147
         Me.ListBox2.Visible = False
         '
         'Label139
         '
-        Me.Label139.Location = New System.Drawing.Point(416, 1687)
+        Me.Label139.Location = New System.Drawing.Point(134, 1653)
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
-        Me.Label139.TabIndex = 140
+        Me.Label139.TabIndex = 148
         Me.Label139.Text = "Label139"
         '
         'Label126
         '
-        Me.Label126.Location = New System.Drawing.Point(542, 1687)
+        Me.Label126.Location = New System.Drawing.Point(260, 1653)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
-        Me.Label126.TabIndex = 141
+        Me.Label126.TabIndex = 149
         Me.Label126.Text = "Label126"
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(668, 1687)
+        Me.Label89.Location = New System.Drawing.Point(386, 1653)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
-        Me.Label89.TabIndex = 142
+        Me.Label89.TabIndex = 150
         Me.Label89.Text = "Label89"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(794, 1687)
+        Me.Label4.Location = New System.Drawing.Point(512, 1653)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 143
+        Me.Label4.TabIndex = 151
         Me.Label4.Text = ""
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(8, 1713)
+        Me.TextBox16.Location = New System.Drawing.Point(638, 1653)
         Me.TextBox16.Name = "TextBox16"
         Me.TextBox16.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox16.TabIndex = 144
+        Me.TextBox16.TabIndex = 152
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(164, 1713)
+        Me.Label86.Location = New System.Drawing.Point(794, 1653)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 145
+        Me.Label86.TabIndex = 153
         Me.Label86.Text = "Label86"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(290, 1713)
+        Me.TextBox18.Location = New System.Drawing.Point(8, 1679)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 146
+        Me.TextBox18.TabIndex = 154
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(446, 1713)
+        Me.Label87.Location = New System.Drawing.Point(164, 1679)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 147
+        Me.Label87.TabIndex = 155
         Me.Label87.Text = "Label87"
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(572, 1713)
+        Me.TextBox19.Location = New System.Drawing.Point(290, 1679)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox19.TabIndex = 148
+        Me.TextBox19.TabIndex = 156
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(728, 1713)
+        Me.Label88.Location = New System.Drawing.Point(446, 1679)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
-        Me.Label88.TabIndex = 149
+        Me.Label88.TabIndex = 157
         Me.Label88.Text = "Label88"
         '
         'TextBox24
         '
-        Me.TextBox24.Location = New System.Drawing.Point(8, 1739)
+        Me.TextBox24.Location = New System.Drawing.Point(572, 1679)
         Me.TextBox24.Name = "TextBox24"
         Me.TextBox24.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox24.TabIndex = 150
+        Me.TextBox24.TabIndex = 158
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(164, 1739)
+        Me.Label14.Location = New System.Drawing.Point(728, 1679)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 151
+        Me.Label14.TabIndex = 159
         Me.Label14.Text = "Label14"
         '
         'Label135
         '
-        Me.Label135.Location = New System.Drawing.Point(290, 1739)
+        Me.Label135.Location = New System.Drawing.Point(854, 1679)
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
-        Me.Label135.TabIndex = 152
+        Me.Label135.TabIndex = 160
         Me.Label135.Text = "Label135"
         '
         'Label142
         '
-        Me.Label142.Location = New System.Drawing.Point(416, 1739)
+        Me.Label142.Location = New System.Drawing.Point(8, 1705)
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(120, 20)
-        Me.Label142.TabIndex = 153
+        Me.Label142.TabIndex = 161
         Me.Label142.Text = "Label142"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(542, 1739)
+        Me.Label6.Location = New System.Drawing.Point(134, 1705)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 154
+        Me.Label6.TabIndex = 162
         Me.Label6.Text = "Label6"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(668, 1739)
+        Me.ProgressBar1.Location = New System.Drawing.Point(260, 1705)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 155
+        Me.ProgressBar1.TabIndex = 163
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(824, 1739)
+        Me.TextBox21.Location = New System.Drawing.Point(416, 1705)
         Me.TextBox21.Name = "TextBox21"
         Me.TextBox21.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox21.TabIndex = 156
+        Me.TextBox21.TabIndex = 164
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(8, 1765)
+        Me.Label25.Location = New System.Drawing.Point(572, 1705)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 157
+        Me.Label25.TabIndex = 165
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(134, 1765)
+        Me.Label24.Location = New System.Drawing.Point(698, 1705)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 158
+        Me.Label24.TabIndex = 166
         Me.Label24.Text = "Label24"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(260, 1765)
+        Me.Label15.Location = New System.Drawing.Point(824, 1705)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 159
+        Me.Label15.TabIndex = 167
         Me.Label15.Text = "Label15"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(386, 1765)
+        Me.Label26.Location = New System.Drawing.Point(8, 1731)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 160
+        Me.Label26.TabIndex = 168
         Me.Label26.Text = "Label26"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(512, 1765)
+        Me.Label61.Location = New System.Drawing.Point(134, 1731)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 161
+        Me.Label61.TabIndex = 169
         Me.Label61.Text = "Label61"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(638, 1765)
+        Me.Label28.Location = New System.Drawing.Point(260, 1731)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 162
+        Me.Label28.TabIndex = 170
         Me.Label28.Text = "Label28"
         '
         'GroupBox1
         '
-        Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox1.TabIndex = 163
+        Me.GroupBox1.TabIndex = 171
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(764, 1765)
+        Me.Label7.Location = New System.Drawing.Point(386, 1731)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 164
+        Me.Label7.TabIndex = 172
         Me.Label7.Text = ""
         '
         'DataGrid2
         '
-        Me.DataGrid2.Location = New System.Drawing.Point(8, 1791)
+        Me.DataGrid2.Location = New System.Drawing.Point(8, 1757)
         Me.DataGrid2.Name = "DataGrid2"
         Me.DataGrid2.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid2.TabIndex = 165
+        Me.DataGrid2.TabIndex = 173
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(774, 1791)
+        Me.Label11.Location = New System.Drawing.Point(774, 1757)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 166
+        Me.Label11.TabIndex = 174
         Me.Label11.Text = "Label11"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 1997)
+        Me.Label12.Location = New System.Drawing.Point(8, 1963)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 167
+        Me.Label12.TabIndex = 175
         Me.Label12.Text = ""
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(134, 1997)
+        Me.Label13.Location = New System.Drawing.Point(134, 1963)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 168
+        Me.Label13.TabIndex = 176
         Me.Label13.Text = "Label13"
         '
         'GroupBox2
         '
-        Me.GroupBox2.Location = New System.Drawing.Point(214, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox2.TabIndex = 169
+        Me.GroupBox2.TabIndex = 177
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(260, 1997)
+        Me.Label21.Location = New System.Drawing.Point(260, 1963)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 170
+        Me.Label21.TabIndex = 178
         Me.Label21.Text = "Label21"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(386, 1997)
+        Me.Label23.Location = New System.Drawing.Point(386, 1963)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 171
+        Me.Label23.TabIndex = 179
         Me.Label23.Text = ""
         '
         'DataGrid5
         '
-        Me.DataGrid5.Location = New System.Drawing.Point(8, 2023)
+        Me.DataGrid5.Location = New System.Drawing.Point(8, 1989)
         Me.DataGrid5.Name = "DataGrid5"
         Me.DataGrid5.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid5.TabIndex = 172
+        Me.DataGrid5.TabIndex = 180
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(774, 2023)
+        Me.Label35.Location = New System.Drawing.Point(774, 1989)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 173
+        Me.Label35.TabIndex = 181
         Me.Label35.Text = "Label35"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 2229)
+        Me.Label36.Location = New System.Drawing.Point(8, 2195)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 174
+        Me.Label36.TabIndex = 182
         Me.Label36.Text = ""
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(134, 2229)
+        Me.Label39.Location = New System.Drawing.Point(134, 2195)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 175
+        Me.Label39.TabIndex = 183
         Me.Label39.Text = "Label39"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 2229)
+        Me.Label40.Location = New System.Drawing.Point(260, 2195)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 176
+        Me.Label40.TabIndex = 184
         Me.Label40.Text = ""
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(386, 2229)
+        Me.Label41.Location = New System.Drawing.Point(386, 2195)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 177
+        Me.Label41.TabIndex = 185
         Me.Label41.Text = "Label41"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(512, 2229)
+        Me.Label42.Location = New System.Drawing.Point(512, 2195)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 178
+        Me.Label42.TabIndex = 186
         Me.Label42.Text = "Label42"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(638, 2229)
+        Me.Label44.Location = New System.Drawing.Point(638, 2195)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 179
+        Me.Label44.TabIndex = 187
         Me.Label44.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(764, 2229)
+        Me.Label45.Location = New System.Drawing.Point(764, 2195)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 180
+        Me.Label45.TabIndex = 188
         Me.Label45.Text = "Label45"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 2255)
+        Me.Label27.Location = New System.Drawing.Point(8, 2221)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 181
+        Me.Label27.TabIndex = 189
         Me.Label27.Text = "Label27"
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(134, 2255)
+        Me.Label46.Location = New System.Drawing.Point(134, 2221)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 182
+        Me.Label46.TabIndex = 190
         Me.Label46.Text = ""
         '
         'DataGrid4
         '
-        Me.DataGrid4.Location = New System.Drawing.Point(8, 2281)
+        Me.DataGrid4.Location = New System.Drawing.Point(8, 2247)
         Me.DataGrid4.Name = "DataGrid4"
         Me.DataGrid4.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid4.TabIndex = 183
+        Me.DataGrid4.TabIndex = 191
         '
         'GroupBox3
         '
-        Me.GroupBox3.Location = New System.Drawing.Point(420, 8)
+        Me.GroupBox3.Location = New System.Drawing.Point(626, 8)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox3.TabIndex = 184
+        Me.GroupBox3.TabIndex = 192
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(774, 2281)
+        Me.Label59.Location = New System.Drawing.Point(774, 2247)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 185
+        Me.Label59.TabIndex = 193
         Me.Label59.Text = "Label59"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(8, 2487)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 2453)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 186
+        Me.TextBox5.TabIndex = 194
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(164, 2487)
+        Me.Label43.Location = New System.Drawing.Point(164, 2453)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 187
+        Me.Label43.TabIndex = 195
         Me.Label43.Text = "Label43"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(290, 2487)
+        Me.Label48.Location = New System.Drawing.Point(290, 2453)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 188
+        Me.Label48.TabIndex = 196
         Me.Label48.Text = ""
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(416, 2487)
+        Me.Label54.Location = New System.Drawing.Point(416, 2453)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 189
+        Me.Label54.TabIndex = 197
         Me.Label54.Text = "Label54"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(542, 2487)
+        Me.TextBox6.Location = New System.Drawing.Point(542, 2453)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 190
+        Me.TextBox6.TabIndex = 198
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(698, 2487)
+        Me.Label55.Location = New System.Drawing.Point(698, 2453)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 191
+        Me.Label55.TabIndex = 199
         Me.Label55.Text = "Label55"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(824, 2487)
+        Me.Label56.Location = New System.Drawing.Point(824, 2453)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 192
+        Me.Label56.TabIndex = 200
         Me.Label56.Text = ""
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(8, 2513)
+        Me.Label57.Location = New System.Drawing.Point(8, 2479)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 193
+        Me.Label57.TabIndex = 201
         Me.Label57.Text = "Label57"
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 2513)
+        Me.Label60.Location = New System.Drawing.Point(134, 2479)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 194
+        Me.Label60.TabIndex = 202
         Me.Label60.Text = "Label60"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(260, 2513)
+        Me.Label62.Location = New System.Drawing.Point(260, 2479)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 195
+        Me.Label62.TabIndex = 203
         Me.Label62.Text = "Label62"
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(386, 2513)
+        Me.Label63.Location = New System.Drawing.Point(386, 2479)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 196
+        Me.Label63.TabIndex = 204
         Me.Label63.Text = "Label63"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(512, 2513)
+        Me.Label64.Location = New System.Drawing.Point(512, 2479)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 197
+        Me.Label64.TabIndex = 205
         Me.Label64.Text = "Label64"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(638, 2513)
+        Me.Label65.Location = New System.Drawing.Point(638, 2479)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 198
+        Me.Label65.TabIndex = 206
         Me.Label65.Text = "Label65"
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(764, 2513)
+        Me.Label66.Location = New System.Drawing.Point(764, 2479)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 199
+        Me.Label66.TabIndex = 207
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(8, 2539)
+        Me.Label67.Location = New System.Drawing.Point(8, 2505)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 200
+        Me.Label67.TabIndex = 208
         Me.Label67.Text = "Label67"
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(134, 2539)
+        Me.RadioButton1.Location = New System.Drawing.Point(134, 2505)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton1.TabIndex = 201
+        Me.RadioButton1.TabIndex = 209
         Me.RadioButton1.Text = "RadioButton1"
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(280, 2539)
+        Me.RadioButton2.Location = New System.Drawing.Point(280, 2505)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton2.TabIndex = 202
+        Me.RadioButton2.TabIndex = 210
         Me.RadioButton2.Text = "RadioButton2"
         '
         'MainMenu1
@@ -2252,6 +2244,7 @@ Partial Class Form56
         Me.Controls.Add(Me.Label116)
         Me.Controls.Add(Me.Label117)
         Me.Controls.Add(Me.Label118)
+        Me.Controls.Add(Me.Label119)
         Me.Controls.Add(Me.Label120)
         Me.Controls.Add(Me.Label121)
         Me.Controls.Add(Me.Button11)
@@ -2259,6 +2252,7 @@ Partial Class Form56
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.ListBox8)
         Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Label84)
         Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Button2)
@@ -2295,13 +2289,17 @@ Partial Class Form56
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Label144)
         Me.Controls.Add(Me.Label145)
+        Me.Controls.Add(Me.Label69)
+        Me.Controls.Add(Me.Label70)
         Me.Controls.Add(Me.Label72)
         Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label80)
         Me.Controls.Add(Me.TextBox7)
         Me.Controls.Add(Me.ComboBox3)
         Me.Controls.Add(Me.ComboBox2)
+        Me.Controls.Add(Me.Label83)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.Label91)
         Me.Controls.Add(Me.Button4)
@@ -2311,6 +2309,8 @@ Partial Class Form56
         Me.Controls.Add(Me.Label92)
         Me.Controls.Add(Me.Label93)
         Me.Controls.Add(Me.DateTimePicker1)
+        Me.Controls.Add(Me.Label95)
+        Me.Controls.Add(Me.Label96)
         Me.Controls.Add(Me.Label98)
         Me.Controls.Add(Me.Button8)
         Me.Controls.Add(Me.ListBox5)

@@ -75,8 +75,8 @@ Partial Class Form6
         Me.Label78 = New System.Windows.Forms.Label()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
@@ -107,15 +107,15 @@ Partial Class Form6
         Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.Label20 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label28 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.Label28 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label36 = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.Label21 = New System.Windows.Forms.Label()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label36 = New System.Windows.Forms.Label()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label34 = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
@@ -124,10 +124,10 @@ Partial Class Form6
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.Label31 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.Label43 = New System.Windows.Forms.Label()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label42 = New System.Windows.Forms.Label()
         Me.Label37 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -187,8 +187,8 @@ Partial Class Form6
         Me.Label46 = New System.Windows.Forms.Label()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label49 = New System.Windows.Forms.Label()
         Me.Label50 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
         Me.Label51 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label52 = New System.Windows.Forms.Label()
@@ -198,9 +198,9 @@ Partial Class Form6
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.Label56 = New System.Windows.Forms.Label()
         Me.Label57 = New System.Windows.Forms.Label()
-        Me.Label44 = New System.Windows.Forms.Label()
         Me.Label58 = New System.Windows.Forms.Label()
         Me.Label59 = New System.Windows.Forms.Label()
+        Me.Label44 = New System.Windows.Forms.Label()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
         Me.ListBox5 = New System.Windows.Forms.ListBox()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
@@ -211,8 +211,8 @@ Partial Class Form6
         Me.ListBox6 = New System.Windows.Forms.ListBox()
         Me.ListBox7 = New System.Windows.Forms.ListBox()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
-        Me.Label72 = New System.Windows.Forms.Label()
         Me.Label63 = New System.Windows.Forms.Label()
+        Me.Label72 = New System.Windows.Forms.Label()
         Me.Label68 = New System.Windows.Forms.Label()
         Me.Label69 = New System.Windows.Forms.Label()
         Me.Label70 = New System.Windows.Forms.Label()
@@ -422,21 +422,12 @@ Partial Class Form6
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
         Me.GroupBox11.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 21
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
-        '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
         '
         'Label80
         '
@@ -446,498 +437,500 @@ Partial Class Form6
         Me.Label80.TabIndex = 22
         Me.Label80.Text = "Label80"
         '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(512, 97)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 23
+        Me.Label81.Text = "Label81"
+        '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(512, 97)
+        Me.Button20.Location = New System.Drawing.Point(638, 97)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 23
+        Me.Button20.TabIndex = 24
         Me.Button20.Text = "Button20"
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(618, 97)
+        Me.Label82.Location = New System.Drawing.Point(744, 97)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
-        Me.Label82.TabIndex = 24
+        Me.Label82.TabIndex = 25
         Me.Label82.Text = "Label82"
         '
         'GroupBox12
         '
-        Me.GroupBox12.Controls.Add(Me.Label84)
-        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.GroupBox12.Location = New System.Drawing.Point(8, 129)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox12.TabIndex = 25
+        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.TabIndex = 26
         Me.GroupBox12.Text = "GroupBox12"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(8, 20)
+        Me.Label84.Location = New System.Drawing.Point(214, 129)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
-        Me.Label84.TabIndex = 0
+        Me.Label84.TabIndex = 27
         Me.Label84.Text = "Label84"
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(134, 20)
+        Me.Label85.Location = New System.Drawing.Point(340, 129)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 1
+        Me.Label85.TabIndex = 28
         Me.Label85.Text = "Label85"
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(276, 129)
+        Me.Label87.Location = New System.Drawing.Point(466, 129)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 26
+        Me.Label87.TabIndex = 29
         Me.Label87.Text = "Label87"
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(402, 129)
+        Me.Label86.Location = New System.Drawing.Point(592, 129)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 27
+        Me.Label86.TabIndex = 30
         Me.Label86.Text = "Label86"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(528, 129)
+        Me.Button21.Location = New System.Drawing.Point(718, 129)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 28
+        Me.Button21.TabIndex = 31
         Me.Button21.Text = "Button21"
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(634, 129)
+        Me.Button22.Location = New System.Drawing.Point(824, 129)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
-        Me.Button22.TabIndex = 29
+        Me.Button22.TabIndex = 32
         Me.Button22.Text = "Button22"
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(740, 129)
+        Me.Label83.Location = New System.Drawing.Point(8, 195)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 30
+        Me.Label83.TabIndex = 33
         Me.Label83.Text = "Label83"
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(8, 183)
+        Me.CheckBox1.Location = New System.Drawing.Point(134, 195)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox1.TabIndex = 31
+        Me.CheckBox1.TabIndex = 34
         Me.CheckBox1.Text = "CheckBox1"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(154, 183)
+        Me.Label11.Location = New System.Drawing.Point(280, 195)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 32
+        Me.Label11.TabIndex = 35
         Me.Label11.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(280, 183)
+        Me.Label10.Location = New System.Drawing.Point(406, 195)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 33
+        Me.Label10.TabIndex = 36
         Me.Label10.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(406, 183)
+        Me.Label9.Location = New System.Drawing.Point(532, 195)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 34
+        Me.Label9.TabIndex = 37
         Me.Label9.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(532, 183)
+        Me.Label8.Location = New System.Drawing.Point(658, 195)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 35
+        Me.Label8.TabIndex = 38
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(658, 183)
+        Me.Label7.Location = New System.Drawing.Point(784, 195)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 36
+        Me.Label7.TabIndex = 39
         Me.Label7.Text = ""
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(784, 183)
+        Me.Label6.Location = New System.Drawing.Point(8, 221)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 37
+        Me.Label6.TabIndex = 40
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(8, 209)
+        Me.Label5.Location = New System.Drawing.Point(134, 221)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 38
+        Me.Label5.TabIndex = 41
         Me.Label5.Text = "Label5"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(134, 209)
+        Me.Label4.Location = New System.Drawing.Point(260, 221)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 39
+        Me.Label4.TabIndex = 42
         Me.Label4.Text = "Label4"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(260, 209)
+        Me.Label3.Location = New System.Drawing.Point(386, 221)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 40
+        Me.Label3.TabIndex = 43
         Me.Label3.Text = "Label3"
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 235)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 247)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 41
+        Me.DataGrid1.TabIndex = 44
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(774, 235)
+        Me.Label23.Location = New System.Drawing.Point(774, 247)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 42
+        Me.Label23.TabIndex = 45
         Me.Label23.Text = "Label23"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 441)
+        Me.Label27.Location = New System.Drawing.Point(8, 453)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 43
+        Me.Label27.TabIndex = 46
         Me.Label27.Text = "Label27"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(134, 441)
+        Me.Label26.Location = New System.Drawing.Point(134, 453)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 44
+        Me.Label26.TabIndex = 47
         Me.Label26.Text = "Label26"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(260, 441)
+        Me.Label25.Location = New System.Drawing.Point(260, 453)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 45
+        Me.Label25.TabIndex = 48
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(386, 441)
+        Me.Label24.Location = New System.Drawing.Point(386, 453)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 46
+        Me.Label24.TabIndex = 49
         Me.Label24.Text = "Label24"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(512, 441)
+        Me.Label22.Location = New System.Drawing.Point(512, 453)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 47
+        Me.Label22.TabIndex = 50
         Me.Label22.Text = "Label22"
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(260, 685)
+        Me.ListBox2.Location = New System.Drawing.Point(794, 697)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 48
+        Me.ListBox2.TabIndex = 51
         Me.ListBox2.Visible = False
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(638, 441)
+        Me.Label20.Location = New System.Drawing.Point(638, 453)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 49
+        Me.Label20.TabIndex = 52
         Me.Label20.Text = "Label20"
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label30)
-        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(356, 33)
+        Me.GroupBox1.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox1.TabIndex = 50
+        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.TabIndex = 53
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.TabIndex = 0
+        Me.Label28.Text = ""
+        '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 20)
+        Me.Label30.Location = New System.Drawing.Point(764, 453)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 0
+        Me.Label30.TabIndex = 54
         Me.Label30.Text = "Label30"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(134, 20)
+        Me.Label29.Location = New System.Drawing.Point(8, 479)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 1
+        Me.Label29.TabIndex = 55
         Me.Label29.Text = "Label29"
-        '
-        'Label28
-        '
-        Me.Label28.Location = New System.Drawing.Point(8, 46)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 2
-        Me.Label28.Text = ""
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Label36)
         Me.GroupBox2.Controls.Add(Me.TextBox4)
         Me.GroupBox2.Controls.Add(Me.Label21)
-        Me.GroupBox2.Location = New System.Drawing.Point(624, 33)
+        Me.GroupBox2.Location = New System.Drawing.Point(562, 33)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, 74)
-        Me.GroupBox2.TabIndex = 51
+        Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
+        Me.GroupBox2.TabIndex = 56
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(8, 20)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 0
-        Me.Label36.Text = "Label36"
-        '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 20)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 1
+        Me.TextBox4.TabIndex = 0
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 46)
+        Me.Label21.Location = New System.Drawing.Point(164, 20)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 2
+        Me.Label21.TabIndex = 1
         Me.Label21.Text = "Label21"
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(260, 488)
+        Me.ListBox3.Location = New System.Drawing.Point(668, 499)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox3.TabIndex = 52
+        Me.ListBox3.TabIndex = 57
         Me.ListBox3.Visible = False
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(764, 441)
+        Me.ComboBox1.Location = New System.Drawing.Point(134, 479)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 53
+        Me.ComboBox1.TabIndex = 58
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(290, 479)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(120, 20)
+        Me.Label36.TabIndex = 59
+        Me.Label36.Text = "Label36"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(8, 468)
+        Me.Label35.Location = New System.Drawing.Point(416, 479)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 54
+        Me.Label35.TabIndex = 60
         Me.Label35.Text = "Label35"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(134, 468)
+        Me.Label34.Location = New System.Drawing.Point(542, 479)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 55
+        Me.Label34.TabIndex = 61
         Me.Label34.Text = "Label34"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(260, 468)
+        Me.TextBox5.Location = New System.Drawing.Point(668, 479)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 56
+        Me.TextBox5.TabIndex = 62
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(416, 468)
+        Me.Label33.Location = New System.Drawing.Point(824, 479)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 57
+        Me.Label33.TabIndex = 63
         Me.Label33.Text = "Label33"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(542, 468)
+        Me.Label32.Location = New System.Drawing.Point(8, 506)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 58
+        Me.Label32.TabIndex = 64
         Me.Label32.Text = "Label32"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(668, 468)
+        Me.TextBox6.Location = New System.Drawing.Point(134, 506)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 59
+        Me.TextBox6.TabIndex = 65
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(824, 468)
+        Me.Label31.Location = New System.Drawing.Point(290, 506)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 60
+        Me.Label31.TabIndex = 66
         Me.Label31.Text = "Label31"
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label43)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.GroupBox3.Controls.Add(Me.Label41)
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
-        Me.GroupBox3.TabIndex = 61
+        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.TabIndex = 67
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(8, 20)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 0
-        Me.Label43.Text = "Label43"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 20)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(8, 46)
+        Me.Label41.Location = New System.Drawing.Point(164, 20)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 2
+        Me.Label41.TabIndex = 1
         Me.Label41.Text = "Label41"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(134, 46)
+        Me.ListBox1.Location = New System.Drawing.Point(8, 46)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 3
+        Me.ListBox1.TabIndex = 2
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(416, 506)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 68
+        Me.Label43.Text = "Label43"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(8, 494)
+        Me.Label42.Location = New System.Drawing.Point(542, 506)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 62
+        Me.Label42.TabIndex = 69
         Me.Label42.Text = "Label42"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(134, 494)
+        Me.Label37.Location = New System.Drawing.Point(668, 506)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 63
+        Me.Label37.TabIndex = 70
         Me.Label37.Text = "Label37"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(260, 494)
+        Me.Label1.Location = New System.Drawing.Point(794, 506)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 64
+        Me.Label1.TabIndex = 71
         Me.Label1.Text = "Label1"
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(386, 494)
+        Me.Label2.Location = New System.Drawing.Point(8, 532)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 65
+        Me.Label2.TabIndex = 72
         Me.Label2.Text = "Label2"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(512, 494)
+        Me.Label38.Location = New System.Drawing.Point(134, 532)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 66
+        Me.Label38.TabIndex = 73
         Me.Label38.Text = "Label38"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(638, 494)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(260, 532)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 67
+        Me.DateTimePicker2.TabIndex = 74
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(794, 494)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(416, 532)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 68
+        Me.DateTimePicker1.TabIndex = 75
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(8, 520)
+        Me.Label90.Location = New System.Drawing.Point(572, 532)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 69
+        Me.Label90.TabIndex = 76
         Me.Label90.Text = "Label90"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(134, 520)
+        Me.TextBox8.Location = New System.Drawing.Point(698, 532)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 70
+        Me.TextBox8.TabIndex = 77
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(356, 33)
+        Me.GroupBox23.Location = New System.Drawing.Point(306, 33)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 71
+        Me.GroupBox23.TabIndex = 78
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -951,57 +944,57 @@ Partial Class Form6
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(290, 520)
+        Me.Button51.Location = New System.Drawing.Point(854, 532)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 72
+        Me.Button51.TabIndex = 79
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(396, 520)
+        Me.Label218.Location = New System.Drawing.Point(8, 564)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 73
+        Me.Label218.TabIndex = 80
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(522, 520)
+        Me.Label186.Location = New System.Drawing.Point(134, 564)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 74
+        Me.Label186.TabIndex = 81
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(648, 520)
+        Me.Label185.Location = New System.Drawing.Point(260, 564)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 75
+        Me.Label185.TabIndex = 82
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(774, 520)
+        Me.Label191.Location = New System.Drawing.Point(386, 564)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 76
+        Me.Label191.TabIndex = 83
         Me.Label191.Text = "Label191"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(8, 552)
+        Me.ComboBox19.Location = New System.Drawing.Point(512, 564)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 77
+        Me.ComboBox19.TabIndex = 84
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(164, 552)
+        Me.PictureBox1.Location = New System.Drawing.Point(668, 564)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 78
+        Me.PictureBox1.TabIndex = 85
         '
         'ContextMenuStrip1
         '
@@ -1021,17 +1014,17 @@ Partial Class Form6
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(270, 552)
+        Me.ComboBox3.Location = New System.Drawing.Point(774, 564)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 79
+        Me.ComboBox3.TabIndex = 86
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(426, 552)
+        Me.Label88.Location = New System.Drawing.Point(8, 650)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
-        Me.Label88.TabIndex = 80
+        Me.Label88.TabIndex = 87
         Me.Label88.Text = "Label88"
         '
         'MenuStrip1
@@ -1040,7 +1033,7 @@ Partial Class Form6
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 81
+        Me.MenuStrip1.TabIndex = 88
         '
         'ToolStripMenuItem001
         '
@@ -1084,576 +1077,566 @@ Partial Class Form6
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(552, 552)
+        Me.Label19.Location = New System.Drawing.Point(134, 650)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 82
+        Me.Label19.TabIndex = 89
         Me.Label19.Text = "Label19"
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(678, 552)
+        Me.Label89.Location = New System.Drawing.Point(260, 650)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
-        Me.Label89.TabIndex = 83
+        Me.Label89.TabIndex = 90
         Me.Label89.Text = "Label89"
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(804, 552)
+        Me.Label91.Location = New System.Drawing.Point(386, 650)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
-        Me.Label91.TabIndex = 84
+        Me.Label91.TabIndex = 91
         Me.Label91.Text = ""
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(8, 638)
+        Me.Label92.Location = New System.Drawing.Point(512, 650)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
-        Me.Label92.TabIndex = 85
+        Me.Label92.TabIndex = 92
         Me.Label92.Text = "Label92"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(134, 638)
+        Me.TextBox7.Location = New System.Drawing.Point(638, 650)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 86
+        Me.TextBox7.TabIndex = 93
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(290, 638)
+        Me.ComboBox11.Location = New System.Drawing.Point(794, 650)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox11.TabIndex = 87
+        Me.ComboBox11.TabIndex = 94
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(446, 638)
+        Me.Label93.Location = New System.Drawing.Point(8, 677)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
-        Me.Label93.TabIndex = 88
+        Me.Label93.TabIndex = 95
         Me.Label93.Text = "Label93"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(572, 638)
+        Me.Label94.Location = New System.Drawing.Point(134, 677)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 89
+        Me.Label94.TabIndex = 96
         Me.Label94.Text = "Label94"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(698, 638)
+        Me.TextBox9.Location = New System.Drawing.Point(260, 677)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 90
+        Me.TextBox9.TabIndex = 97
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(854, 638)
+        Me.Label95.Location = New System.Drawing.Point(416, 677)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 91
+        Me.Label95.TabIndex = 98
         Me.Label95.Text = "Label95"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 665)
+        Me.Label17.Location = New System.Drawing.Point(542, 677)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 92
+        Me.Label17.TabIndex = 99
         Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 665)
+        Me.Label18.Location = New System.Drawing.Point(668, 677)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 93
+        Me.Label18.TabIndex = 100
         Me.Label18.Text = ""
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(260, 665)
+        Me.TextBox3.Location = New System.Drawing.Point(794, 677)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 94
+        Me.TextBox3.TabIndex = 101
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(416, 665)
+        Me.TextBox2.Location = New System.Drawing.Point(8, 703)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 95
+        Me.TextBox2.TabIndex = 102
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(572, 665)
+        Me.TextBox1.Location = New System.Drawing.Point(164, 703)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 96
+        Me.TextBox1.TabIndex = 103
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(728, 665)
+        Me.Label16.Location = New System.Drawing.Point(320, 703)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 97
+        Me.Label16.TabIndex = 104
         Me.Label16.Text = "Label16"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(854, 665)
+        Me.Label15.Location = New System.Drawing.Point(446, 703)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 98
+        Me.Label15.TabIndex = 105
         Me.Label15.Text = "Label15"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(8, 691)
+        Me.Label14.Location = New System.Drawing.Point(572, 703)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 99
+        Me.Label14.TabIndex = 106
         Me.Label14.Text = "Label14"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(134, 691)
+        Me.Label13.Location = New System.Drawing.Point(698, 703)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 100
+        Me.Label13.TabIndex = 107
         Me.Label13.Text = "Label13"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(260, 691)
+        Me.Label12.Location = New System.Drawing.Point(824, 703)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 101
+        Me.Label12.TabIndex = 108
         Me.Label12.Text = ""
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(386, 691)
+        Me.Label39.Location = New System.Drawing.Point(8, 729)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 102
+        Me.Label39.TabIndex = 109
         Me.Label39.Text = "Label39"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(512, 691)
+        Me.Label40.Location = New System.Drawing.Point(134, 729)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 103
+        Me.Label40.TabIndex = 110
         Me.Label40.Text = "Label40"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label45)
-        Me.GroupBox4.Location = New System.Drawing.Point(638, 691)
+        Me.GroupBox4.Location = New System.Drawing.Point(260, 729)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox4.TabIndex = 104
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 111
         Me.GroupBox4.Text = "GroupBox4"
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(8, 20)
+        Me.Label45.Location = New System.Drawing.Point(466, 729)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 0
+        Me.Label45.TabIndex = 112
         Me.Label45.Text = "Label45"
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(780, 691)
+        Me.Label46.Location = New System.Drawing.Point(592, 729)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 105
+        Me.Label46.TabIndex = 113
         Me.Label46.Text = "Label46"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(8, 745)
+        Me.Label47.Location = New System.Drawing.Point(718, 729)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 106
+        Me.Label47.TabIndex = 114
         Me.Label47.Text = "Label47"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label49)
         Me.GroupBox5.Controls.Add(Me.Label50)
-        Me.GroupBox5.Location = New System.Drawing.Point(478, 33)
+        Me.GroupBox5.Location = New System.Drawing.Point(428, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox5.TabIndex = 107
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.TabIndex = 115
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label49
-        '
-        Me.Label49.Location = New System.Drawing.Point(8, 20)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 0
-        Me.Label49.Text = "Label49"
-        '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(134, 20)
+        Me.Label50.Location = New System.Drawing.Point(8, 20)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 1
+        Me.Label50.TabIndex = 0
         Me.Label50.Text = ""
+        '
+        'Label49
+        '
+        Me.Label49.Location = New System.Drawing.Point(844, 729)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(120, 20)
+        Me.Label49.TabIndex = 116
+        Me.Label49.Text = "Label49"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 745)
+        Me.Label51.Location = New System.Drawing.Point(8, 795)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 108
+        Me.Label51.TabIndex = 117
         Me.Label51.Text = "Label51"
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label52)
-        Me.GroupBox6.Controls.Add(Me.Label53)
-        Me.GroupBox6.Location = New System.Drawing.Point(8, 33)
+        Me.GroupBox6.Location = New System.Drawing.Point(570, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox6.TabIndex = 109
+        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.TabIndex = 118
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(8, 20)
+        Me.Label52.Location = New System.Drawing.Point(134, 795)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 0
+        Me.Label52.TabIndex = 119
         Me.Label52.Text = "Label52"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(134, 20)
+        Me.Label53.Location = New System.Drawing.Point(260, 795)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 1
+        Me.Label53.TabIndex = 120
         Me.Label53.Text = "Label53"
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(260, 745)
+        Me.Label54.Location = New System.Drawing.Point(386, 795)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 110
+        Me.Label54.TabIndex = 121
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(386, 745)
+        Me.Label55.Location = New System.Drawing.Point(512, 795)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 111
+        Me.Label55.TabIndex = 122
         Me.Label55.Text = "Label55"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label56)
-        Me.GroupBox7.Controls.Add(Me.Label57)
-        Me.GroupBox7.Controls.Add(Me.Label44)
-        Me.GroupBox7.Location = New System.Drawing.Point(276, 33)
+        Me.GroupBox7.Location = New System.Drawing.Point(776, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 112
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 123
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(8, 20)
+        Me.Label56.Location = New System.Drawing.Point(638, 795)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 0
+        Me.Label56.TabIndex = 124
         Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(134, 20)
+        Me.Label57.Location = New System.Drawing.Point(764, 795)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 1
+        Me.Label57.TabIndex = 125
         Me.Label57.Text = "Label57"
-        '
-        'Label44
-        '
-        Me.Label44.Location = New System.Drawing.Point(8, 46)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 2
-        Me.Label44.Text = "Label44"
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(512, 745)
+        Me.Label58.Location = New System.Drawing.Point(8, 821)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 113
+        Me.Label58.TabIndex = 126
         Me.Label58.Text = "Label58"
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(638, 745)
+        Me.Label59.Location = New System.Drawing.Point(134, 821)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 114
+        Me.Label59.TabIndex = 127
         Me.Label59.Text = "Label59"
+        '
+        'Label44
+        '
+        Me.Label44.Location = New System.Drawing.Point(260, 821)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(120, 20)
+        Me.Label44.TabIndex = 128
+        Me.Label44.Text = "Label44"
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(764, 745)
+        Me.ListBox4.Location = New System.Drawing.Point(386, 821)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 115
+        Me.ListBox4.TabIndex = 129
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(8, 846)
+        Me.ListBox5.Location = New System.Drawing.Point(592, 821)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 116
+        Me.ListBox5.TabIndex = 130
         '
         'GroupBox8
         '
-        Me.GroupBox8.Controls.Add(Me.Label48)
-        Me.GroupBox8.Controls.Add(Me.Label60)
-        Me.GroupBox8.Location = New System.Drawing.Point(544, 33)
+        Me.GroupBox8.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox8.TabIndex = 117
+        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.TabIndex = 131
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(8, 20)
+        Me.Label48.Location = New System.Drawing.Point(798, 821)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 0
+        Me.Label48.TabIndex = 132
         Me.Label48.Text = "Label48"
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 20)
+        Me.Label60.Location = New System.Drawing.Point(8, 922)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 1
+        Me.Label60.TabIndex = 133
         Me.Label60.Text = "Label60"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(214, 846)
+        Me.Label61.Location = New System.Drawing.Point(134, 922)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 118
+        Me.Label61.TabIndex = 134
         Me.Label61.Text = "Label61"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(340, 846)
+        Me.Label62.Location = New System.Drawing.Point(260, 922)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 119
+        Me.Label62.TabIndex = 135
         Me.Label62.Text = "Label62"
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(466, 846)
+        Me.ListBox6.Location = New System.Drawing.Point(386, 922)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 120
+        Me.ListBox6.TabIndex = 136
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(672, 846)
+        Me.ListBox7.Location = New System.Drawing.Point(592, 922)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 121
+        Me.ListBox7.TabIndex = 137
         '
         'GroupBox10
         '
-        Me.GroupBox10.Controls.Add(Me.Label72)
         Me.GroupBox10.Controls.Add(Me.Label63)
-        Me.GroupBox10.Location = New System.Drawing.Point(8, 33)
+        Me.GroupBox10.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox10.TabIndex = 122
+        Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox10.TabIndex = 138
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
-        'Label72
-        '
-        Me.Label72.Location = New System.Drawing.Point(8, 20)
-        Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 0
-        Me.Label72.Text = "Label72"
-        '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(134, 20)
+        Me.Label63.Location = New System.Drawing.Point(8, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 1
+        Me.Label63.TabIndex = 0
         Me.Label63.Text = "Label63"
+        '
+        'Label72
+        '
+        Me.Label72.Location = New System.Drawing.Point(798, 922)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(120, 20)
+        Me.Label72.TabIndex = 139
+        Me.Label72.Text = "Label72"
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(8, 947)
+        Me.Label68.Location = New System.Drawing.Point(8, 1023)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 123
+        Me.Label68.TabIndex = 140
         Me.Label68.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(134, 947)
+        Me.Label69.Location = New System.Drawing.Point(134, 1023)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 124
+        Me.Label69.TabIndex = 141
         Me.Label69.Text = ""
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(260, 947)
+        Me.Label70.Location = New System.Drawing.Point(260, 1023)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 125
+        Me.Label70.TabIndex = 142
         Me.Label70.Text = ""
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(386, 947)
+        Me.Label71.Location = New System.Drawing.Point(386, 1023)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 126
+        Me.Label71.TabIndex = 143
         Me.Label71.Text = ""
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(512, 947)
+        Me.Label66.Location = New System.Drawing.Point(512, 1023)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 127
+        Me.Label66.TabIndex = 144
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(638, 947)
+        Me.Label67.Location = New System.Drawing.Point(638, 1023)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 128
+        Me.Label67.TabIndex = 145
         Me.Label67.Text = "Label67"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(764, 947)
+        Me.Label65.Location = New System.Drawing.Point(764, 1023)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 129
+        Me.Label65.TabIndex = 146
         Me.Label65.Text = "Label65"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(8, 973)
+        Me.Label64.Location = New System.Drawing.Point(8, 1049)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 130
+        Me.Label64.TabIndex = 147
         Me.Label64.Text = "Label64"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(134, 973)
+        Me.Label73.Location = New System.Drawing.Point(134, 1049)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 131
+        Me.Label73.TabIndex = 148
         Me.Label73.Text = ""
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(260, 973)
+        Me.Label74.Location = New System.Drawing.Point(260, 1049)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 132
+        Me.Label74.TabIndex = 149
         Me.Label74.Text = "Label74"
         '
         'ListBox8
         '
-        Me.ListBox8.Location = New System.Drawing.Point(386, 973)
+        Me.ListBox8.Location = New System.Drawing.Point(386, 1049)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 133
+        Me.ListBox8.TabIndex = 150
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(592, 973)
+        Me.Button1.Location = New System.Drawing.Point(592, 1049)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 134
+        Me.Button1.TabIndex = 151
         Me.Button1.Text = "Button1"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(698, 973)
+        Me.Button2.Location = New System.Drawing.Point(698, 1049)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 135
+        Me.Button2.TabIndex = 152
         Me.Button2.Text = "Button2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(804, 973)
+        Me.Button3.Location = New System.Drawing.Point(804, 1049)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 136
+        Me.Button3.TabIndex = 153
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(8, 1074)
+        Me.Button4.Location = New System.Drawing.Point(8, 1150)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 137
+        Me.Button4.TabIndex = 154
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(114, 1074)
+        Me.Button5.Location = New System.Drawing.Point(114, 1150)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 138
+        Me.Button5.TabIndex = 155
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(220, 1074)
+        Me.Button6.Location = New System.Drawing.Point(220, 1150)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 139
+        Me.Button6.TabIndex = 156
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(326, 1074)
+        Me.Button7.Location = New System.Drawing.Point(326, 1150)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 140
+        Me.Button7.TabIndex = 157
         Me.Button7.Text = "Button7"
         '
         'ToolTip1
@@ -1702,9 +1685,12 @@ Partial Class Form6
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.GroupBox12)
+        Me.Controls.Add(Me.Label84)
+        Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
         Me.Controls.Add(Me.Label86)
         Me.Controls.Add(Me.Button21)
@@ -1728,7 +1714,10 @@ Partial Class Form6
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label22)
         Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.TextBox5)
@@ -1736,6 +1725,7 @@ Partial Class Form6
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label1)
@@ -1777,19 +1767,29 @@ Partial Class Form6
         Me.Controls.Add(Me.Label39)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.Label47)
+        Me.Controls.Add(Me.Label49)
         Me.Controls.Add(Me.Label51)
+        Me.Controls.Add(Me.Label52)
+        Me.Controls.Add(Me.Label53)
         Me.Controls.Add(Me.Label54)
         Me.Controls.Add(Me.Label55)
+        Me.Controls.Add(Me.Label56)
+        Me.Controls.Add(Me.Label57)
         Me.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.Label59)
+        Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
+        Me.Controls.Add(Me.Label48)
+        Me.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
+        Me.Controls.Add(Me.Label72)
         Me.Controls.Add(Me.Label68)
         Me.Controls.Add(Me.Label69)
         Me.Controls.Add(Me.Label70)

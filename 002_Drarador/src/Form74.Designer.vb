@@ -107,6 +107,7 @@ Partial Class Form74
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.GroupBox23 = New System.Windows.Forms.GroupBox()
         Me.Button52 = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Button51 = New System.Windows.Forms.Button()
         Me.Label218 = New System.Windows.Forms.Label()
         Me.Label186 = New System.Windows.Forms.Label()
@@ -263,7 +264,6 @@ Partial Class Form74
         Me.Column14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.ComboBox5 = New System.Windows.Forms.ComboBox()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label31 = New System.Windows.Forms.Label()
@@ -554,9 +554,10 @@ Partial Class Form74
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
+        Me.GroupBox23.Controls.Add(Me.Button1)
         Me.GroupBox23.Location = New System.Drawing.Point(8, 58)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(222, 54)
         Me.GroupBox23.TabIndex = 9
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
@@ -568,6 +569,14 @@ Partial Class Form74
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
         Me.Button52.Text = "Button52"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(114, 20)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 1
+        Me.Button1.Text = "Button1"
         '
         'Button51
         '
@@ -1346,7 +1355,7 @@ Partial Class Form74
         Me.GroupBox2.Controls.Add(Me.Button9)
         Me.GroupBox2.Controls.Add(Me.TextBox7)
         Me.GroupBox2.Controls.Add(Me.ListBox6)
-        Me.GroupBox2.Location = New System.Drawing.Point(130, 58)
+        Me.GroupBox2.Location = New System.Drawing.Point(236, 58)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(272, 155)
         Me.GroupBox2.TabIndex = 66
@@ -1593,12 +1602,11 @@ Partial Class Form74
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.Button2)
-        Me.GroupBox3.Controls.Add(Me.Button1)
         Me.GroupBox3.Controls.Add(Me.ComboBox5)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
-        Me.GroupBox3.Location = New System.Drawing.Point(408, 58)
+        Me.GroupBox3.Location = New System.Drawing.Point(514, 58)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(322, 81)
+        Me.GroupBox3.Size = New System.Drawing.Size(272, 80)
         Me.GroupBox3.TabIndex = 83
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
@@ -1611,27 +1619,19 @@ Partial Class Form74
         Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(114, 20)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
-        '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(8, 52)
+        Me.ComboBox5.Location = New System.Drawing.Point(114, 20)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 2
+        Me.ComboBox5.TabIndex = 1
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(164, 52)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 52)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 3
+        Me.TextBox10.TabIndex = 2
         '
         'Label31
         '

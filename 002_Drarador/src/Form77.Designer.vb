@@ -185,8 +185,8 @@ Partial Class Form77
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label43 = New System.Windows.Forms.Label()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.Label42 = New System.Windows.Forms.Label()
+        Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.Label39 = New System.Windows.Forms.Label()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
@@ -1002,10 +1002,9 @@ Partial Class Form77
         '
         Me.GroupBox1.Controls.Add(Me.Label43)
         Me.GroupBox1.Controls.Add(Me.TextBox8)
-        Me.GroupBox1.Controls.Add(Me.ListBox2)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 1226)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox1.Size = New System.Drawing.Size(292, 48)
         Me.GroupBox1.TabIndex = 52
         Me.GroupBox1.Text = "GroupBox1"
         '
@@ -1024,13 +1023,6 @@ Partial Class Form77
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 1
         '
-        'ListBox2
-        '
-        Me.ListBox2.Location = New System.Drawing.Point(8, 46)
-        Me.ListBox2.Name = "ListBox2"
-        Me.ListBox2.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox2.TabIndex = 2
-        '
         'Label42
         '
         Me.Label42.Location = New System.Drawing.Point(306, 1226)
@@ -1039,36 +1031,43 @@ Partial Class Form77
         Me.Label42.TabIndex = 53
         Me.Label42.Text = "Label42"
         '
+        'ListBox2
+        '
+        Me.ListBox2.Location = New System.Drawing.Point(432, 1226)
+        Me.ListBox2.Name = "ListBox2"
+        Me.ListBox2.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox2.TabIndex = 54
+        '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(432, 1226)
+        Me.Label39.Location = New System.Drawing.Point(638, 1226)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 54
+        Me.Label39.TabIndex = 55
         Me.Label39.Text = "Label39"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(558, 1226)
+        Me.Button3.Location = New System.Drawing.Point(764, 1226)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 55
+        Me.Button3.TabIndex = 56
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(664, 1226)
+        Me.Button4.Location = New System.Drawing.Point(870, 1226)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 56
+        Me.Button4.TabIndex = 57
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(770, 1226)
+        Me.Button5.Location = New System.Drawing.Point(8, 1327)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 57
+        Me.Button5.TabIndex = 58
         Me.Button5.Text = "Button5"
         '
         'MenuStrip1
@@ -1077,7 +1076,7 @@ Partial Class Form77
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 58
+        Me.MenuStrip1.TabIndex = 59
         '
         'ToolStripComboBox1
         '
@@ -1189,149 +1188,149 @@ Partial Class Form77
         Me.ListBox3.Location = New System.Drawing.Point(290, 213)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox3.TabIndex = 59
+        Me.ListBox3.TabIndex = 60
         Me.ListBox3.Visible = False
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(8, 1381)
+        Me.Label20.Location = New System.Drawing.Point(114, 1327)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 60
+        Me.Label20.TabIndex = 61
         Me.Label20.Text = "Label20"
         '
         'GroupBox9
         '
-        Me.GroupBox9.Location = New System.Drawing.Point(134, 1381)
+        Me.GroupBox9.Location = New System.Drawing.Point(240, 1327)
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox9.TabIndex = 61
+        Me.GroupBox9.TabIndex = 62
         Me.GroupBox9.Text = "GroupBox9"
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(340, 1381)
+        Me.Label77.Location = New System.Drawing.Point(446, 1327)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
-        Me.Label77.TabIndex = 62
+        Me.Label77.TabIndex = 63
         Me.Label77.Text = "Label77"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(466, 1381)
+        Me.Button19.Location = New System.Drawing.Point(572, 1327)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
-        Me.Button19.TabIndex = 63
+        Me.Button19.TabIndex = 64
         Me.Button19.Text = "Button19"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(572, 1381)
+        Me.Button6.Location = New System.Drawing.Point(678, 1327)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 64
+        Me.Button6.TabIndex = 65
         Me.Button6.Text = "Button6"
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(678, 1381)
+        Me.ComboBox3.Location = New System.Drawing.Point(784, 1327)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 65
+        Me.ComboBox3.TabIndex = 66
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(8, 1447)
+        Me.ComboBox19.Location = New System.Drawing.Point(8, 1393)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 66
+        Me.ComboBox19.TabIndex = 67
         '
         'Label99
         '
-        Me.Label99.Location = New System.Drawing.Point(164, 1447)
+        Me.Label99.Location = New System.Drawing.Point(164, 1393)
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
-        Me.Label99.TabIndex = 67
+        Me.Label99.TabIndex = 68
         Me.Label99.Text = "Label99"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(290, 1447)
+        Me.Label21.Location = New System.Drawing.Point(290, 1393)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 68
+        Me.Label21.TabIndex = 69
         Me.Label21.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(416, 1447)
+        Me.Label22.Location = New System.Drawing.Point(416, 1393)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 69
+        Me.Label22.TabIndex = 70
         Me.Label22.Text = "Label22"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(542, 1447)
+        Me.Label23.Location = New System.Drawing.Point(542, 1393)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 70
+        Me.Label23.TabIndex = 71
         Me.Label23.Text = ""
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(668, 1447)
+        Me.Label24.Location = New System.Drawing.Point(668, 1393)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 71
+        Me.Label24.TabIndex = 72
         Me.Label24.Text = "Label24"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(794, 1447)
+        Me.Label25.Location = New System.Drawing.Point(794, 1393)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 72
+        Me.Label25.TabIndex = 73
         Me.Label25.Text = "Label25"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(8, 1474)
+        Me.Label26.Location = New System.Drawing.Point(8, 1420)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 73
+        Me.Label26.TabIndex = 74
         Me.Label26.Text = ""
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(134, 1474)
+        Me.Label30.Location = New System.Drawing.Point(134, 1420)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 74
+        Me.Label30.TabIndex = 75
         Me.Label30.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(260, 1474)
+        Me.Label32.Location = New System.Drawing.Point(260, 1420)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 75
+        Me.Label32.TabIndex = 76
         Me.Label32.Text = ""
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(386, 1474)
+        Me.Label33.Location = New System.Drawing.Point(386, 1420)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 76
+        Me.Label33.TabIndex = 77
         Me.Label33.Text = ""
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(512, 1474)
+        Me.Label34.Location = New System.Drawing.Point(512, 1420)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 77
+        Me.Label34.TabIndex = 78
         Me.Label34.Text = ""
         '
         'GroupBox2
@@ -1340,7 +1339,7 @@ Partial Class Form77
         Me.GroupBox2.Location = New System.Drawing.Point(126, 33)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(216, 123)
-        Me.GroupBox2.TabIndex = 78
+        Me.GroupBox2.TabIndex = 79
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
@@ -1397,7 +1396,7 @@ Partial Class Form77
         Me.Panel3.Location = New System.Drawing.Point(348, 33)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(162, 32)
-        Me.Panel3.TabIndex = 79
+        Me.Panel3.TabIndex = 80
         Me.Panel3.Visible = False
         '
         'TextBox10
@@ -1409,10 +1408,10 @@ Partial Class Form77
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(638, 1474)
+        Me.Label40.Location = New System.Drawing.Point(638, 1420)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 80
+        Me.Label40.TabIndex = 81
         Me.Label40.Text = "Label40"
         '
         'Process4
@@ -1488,6 +1487,7 @@ Partial Class Form77
         Me.Controls.Add(Me.Label19)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Label42)
+        Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.Label39)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)

@@ -78,8 +78,8 @@ Partial Class Form8
         Me.components = New System.ComponentModel.Container()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
-        Me.Label85 = New System.Windows.Forms.Label()
         Me.Label84 = New System.Windows.Forms.Label()
+        Me.Label85 = New System.Windows.Forms.Label()
         Me.Label87 = New System.Windows.Forms.Label()
         Me.Label86 = New System.Windows.Forms.Label()
         Me.Button21 = New System.Windows.Forms.Button()
@@ -122,12 +122,13 @@ Partial Class Form8
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.TextBox11 = New System.Windows.Forms.TextBox()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
+        Me.Label23 = New System.Windows.Forms.Label()
         Me.Label39 = New System.Windows.Forms.Label()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label48 = New System.Windows.Forms.Label()
         Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label48 = New System.Windows.Forms.Label()
         Me.Label50 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -137,9 +138,9 @@ Partial Class Form8
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.Label55 = New System.Windows.Forms.Label()
-        Me.Label58 = New System.Windows.Forms.Label()
         Me.Label56 = New System.Windows.Forms.Label()
         Me.Label57 = New System.Windows.Forms.Label()
+        Me.Label58 = New System.Windows.Forms.Label()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
@@ -163,8 +164,8 @@ Partial Class Form8
         Me.Label78 = New System.Windows.Forms.Label()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.ToolStripMenuItem01 = New System.Windows.Forms.ToolStripMenuItem()
@@ -182,11 +183,12 @@ Partial Class Form8
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label38 = New System.Windows.Forms.Label()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
-        Me.Label23 = New System.Windows.Forms.Label()
         Me.Label71 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label42 = New System.Windows.Forms.Label()
+        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
@@ -195,14 +197,12 @@ Partial Class Form8
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
-        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.MenuItem3 = New System.Windows.Forms.MenuItem()
         Me.MenuItem7 = New System.Windows.Forms.MenuItem()
         Me.MenuItem2 = New System.Windows.Forms.MenuItem()
         Me.MenuItem4 = New System.Windows.Forms.MenuItem()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.Label30 = New System.Windows.Forms.Label()
         Me.Label28 = New System.Windows.Forms.Label()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.Label27 = New System.Windows.Forms.Label()
@@ -237,298 +237,297 @@ Partial Class Form8
         '
         'GroupBox12
         '
-        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.GroupBox12.Location = New System.Drawing.Point(134, 33)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 1
         Me.GroupBox12.Text = "GroupBox12"
         '
-        'Label85
-        '
-        Me.Label85.Location = New System.Drawing.Point(8, 20)
-        Me.Label85.Name = "Label85"
-        Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 0
-        Me.Label85.Text = "Label85"
-        '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(276, 33)
+        Me.Label84.Location = New System.Drawing.Point(340, 33)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 2
         Me.Label84.Text = "Label84"
         '
+        'Label85
+        '
+        Me.Label85.Location = New System.Drawing.Point(466, 33)
+        Me.Label85.Name = "Label85"
+        Me.Label85.Size = New System.Drawing.Size(120, 20)
+        Me.Label85.TabIndex = 3
+        Me.Label85.Text = "Label85"
+        '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(402, 33)
+        Me.Label87.Location = New System.Drawing.Point(592, 33)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 3
+        Me.Label87.TabIndex = 4
         Me.Label87.Text = "Label87"
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(528, 33)
+        Me.Label86.Location = New System.Drawing.Point(718, 33)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 4
+        Me.Label86.TabIndex = 5
         Me.Label86.Text = "Label86"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(654, 33)
+        Me.Button21.Location = New System.Drawing.Point(844, 33)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 5
+        Me.Button21.TabIndex = 6
         Me.Button21.Text = "Button21"
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(760, 33)
+        Me.Button22.Location = New System.Drawing.Point(8, 99)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
-        Me.Button22.TabIndex = 6
+        Me.Button22.TabIndex = 7
         Me.Button22.Text = "Button22"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 87)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(114, 99)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 7
+        Me.DateTimePicker1.TabIndex = 8
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(164, 87)
+        Me.ComboBox19.Location = New System.Drawing.Point(270, 99)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 8
+        Me.ComboBox19.TabIndex = 9
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(320, 87)
+        Me.TextBox7.Location = New System.Drawing.Point(426, 99)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 9
+        Me.TextBox7.TabIndex = 10
         '
         'DateTimePicker3
         '
-        Me.DateTimePicker3.Location = New System.Drawing.Point(476, 87)
+        Me.DateTimePicker3.Location = New System.Drawing.Point(582, 99)
         Me.DateTimePicker3.Name = "DateTimePicker3"
         Me.DateTimePicker3.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker3.TabIndex = 10
+        Me.DateTimePicker3.TabIndex = 11
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(632, 87)
+        Me.ComboBox4.Location = New System.Drawing.Point(738, 99)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 11
+        Me.ComboBox4.TabIndex = 12
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(788, 87)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 131)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 12
+        Me.ComboBox2.TabIndex = 13
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(8, 114)
+        Me.TextBox9.Location = New System.Drawing.Point(164, 131)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 13
+        Me.TextBox9.TabIndex = 14
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(164, 114)
+        Me.Label93.Location = New System.Drawing.Point(320, 131)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
-        Me.Label93.TabIndex = 14
+        Me.Label93.TabIndex = 15
         Me.Label93.Text = "Label93"
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(290, 114)
+        Me.Label63.Location = New System.Drawing.Point(446, 131)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 15
+        Me.Label63.TabIndex = 16
         Me.Label63.Text = ""
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(416, 114)
+        Me.ComboBox3.Location = New System.Drawing.Point(572, 131)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 16
+        Me.ComboBox3.TabIndex = 17
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(572, 114)
+        Me.TextBox8.Location = New System.Drawing.Point(728, 131)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 17
+        Me.TextBox8.TabIndex = 18
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(728, 114)
+        Me.ComboBox11.Location = New System.Drawing.Point(8, 158)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox11.TabIndex = 18
+        Me.ComboBox11.TabIndex = 19
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(8, 141)
+        Me.Label68.Location = New System.Drawing.Point(164, 158)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 19
+        Me.Label68.TabIndex = 20
         Me.Label68.Text = ""
         '
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"قبض بطاقة"})
-        Me.ComboBox1.Location = New System.Drawing.Point(134, 141)
+        Me.ComboBox1.Location = New System.Drawing.Point(290, 158)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 20
+        Me.ComboBox1.TabIndex = 21
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(290, 141)
+        Me.ComboBox6.Location = New System.Drawing.Point(446, 158)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 21
+        Me.ComboBox6.TabIndex = 22
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(446, 141)
+        Me.TextBox4.Location = New System.Drawing.Point(602, 158)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 22
+        Me.TextBox4.TabIndex = 23
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(602, 141)
+        Me.TextBox5.Location = New System.Drawing.Point(758, 158)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 23
+        Me.TextBox5.TabIndex = 24
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(758, 141)
+        Me.Label31.Location = New System.Drawing.Point(8, 185)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 24
+        Me.Label31.TabIndex = 25
         Me.Label31.Text = ""
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(8, 168)
+        Me.TextBox2.Location = New System.Drawing.Point(134, 185)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 25
+        Me.TextBox2.TabIndex = 26
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(164, 168)
+        Me.TextBox1.Location = New System.Drawing.Point(290, 185)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 26
+        Me.TextBox1.TabIndex = 27
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(320, 168)
+        Me.Label12.Location = New System.Drawing.Point(446, 185)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 27
+        Me.Label12.TabIndex = 28
         Me.Label12.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(446, 168)
+        Me.Label11.Location = New System.Drawing.Point(572, 185)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 28
+        Me.Label11.TabIndex = 29
         Me.Label11.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(572, 168)
+        Me.Label10.Location = New System.Drawing.Point(698, 185)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 29
+        Me.Label10.TabIndex = 30
         Me.Label10.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(698, 168)
+        Me.Label9.Location = New System.Drawing.Point(824, 185)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 30
+        Me.Label9.TabIndex = 31
         Me.Label9.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 194)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 211)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 31
+        Me.DataGrid1.TabIndex = 32
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 194)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 211)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 32
+        Me.TextBox3.TabIndex = 33
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 400)
+        Me.Label17.Location = New System.Drawing.Point(8, 417)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 33
+        Me.Label17.TabIndex = 34
         Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 400)
+        Me.Label18.Location = New System.Drawing.Point(134, 417)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 34
+        Me.Label18.TabIndex = 35
         Me.Label18.Text = ""
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(260, 400)
+        Me.Label25.Location = New System.Drawing.Point(260, 417)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 35
+        Me.Label25.TabIndex = 36
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(386, 400)
+        Me.Label24.Location = New System.Drawing.Point(386, 417)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 36
+        Me.Label24.TabIndex = 37
         Me.Label24.Text = "Label24"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(512, 400)
+        Me.Label21.Location = New System.Drawing.Point(512, 417)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 37
+        Me.Label21.TabIndex = 38
         Me.Label21.Text = "Label21"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(638, 400)
+        Me.Label37.Location = New System.Drawing.Point(638, 417)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 38
+        Me.Label37.TabIndex = 39
         Me.Label37.Text = "Label37"
         '
         'GroupBox23
@@ -537,7 +536,7 @@ Partial Class Form8
         Me.GroupBox23.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 39
+        Me.GroupBox23.TabIndex = 40
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -551,395 +550,396 @@ Partial Class Form8
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(764, 400)
+        Me.CheckBox1.Location = New System.Drawing.Point(764, 417)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox1.TabIndex = 40
+        Me.CheckBox1.TabIndex = 41
         Me.CheckBox1.Text = "CheckBox1"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 426)
+        Me.TextBox6.Location = New System.Drawing.Point(8, 443)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 41
+        Me.TextBox6.TabIndex = 42
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(164, 426)
+        Me.TextBox11.Location = New System.Drawing.Point(164, 443)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox11.TabIndex = 42
+        Me.TextBox11.TabIndex = 43
         '
         'ListBox2
         '
         Me.ListBox2.Location = New System.Drawing.Point(130, 33)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox2.TabIndex = 43
+        Me.ListBox2.TabIndex = 44
         Me.ListBox2.Visible = False
+        '
+        'Label23
+        '
+        Me.Label23.Location = New System.Drawing.Point(320, 443)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(120, 20)
+        Me.Label23.TabIndex = 45
+        Me.Label23.Text = "Label23"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(320, 426)
+        Me.Label39.Location = New System.Drawing.Point(446, 443)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 44
+        Me.Label39.TabIndex = 46
         Me.Label39.Text = "Label39"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(446, 426)
+        Me.Label40.Location = New System.Drawing.Point(572, 443)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 45
+        Me.Label40.TabIndex = 47
         Me.Label40.Text = "Label40"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(572, 426)
+        Me.Label47.Location = New System.Drawing.Point(698, 443)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 46
+        Me.Label47.TabIndex = 48
         Me.Label47.Text = "Label47"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label48)
         Me.GroupBox5.Controls.Add(Me.Label49)
         Me.GroupBox5.Location = New System.Drawing.Point(336, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox5.TabIndex = 47
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.TabIndex = 49
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label48
-        '
-        Me.Label48.Location = New System.Drawing.Point(8, 20)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 0
-        Me.Label48.Text = "Label48"
-        '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(134, 20)
+        Me.Label49.Location = New System.Drawing.Point(8, 20)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 1
+        Me.Label49.TabIndex = 0
         Me.Label49.Text = ""
+        '
+        'Label48
+        '
+        Me.Label48.Location = New System.Drawing.Point(824, 443)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(120, 20)
+        Me.Label48.TabIndex = 50
+        Me.Label48.Text = "Label48"
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(698, 426)
+        Me.Label50.Location = New System.Drawing.Point(8, 469)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 48
+        Me.Label50.TabIndex = 51
         Me.Label50.Text = "Label50"
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label2)
-        Me.GroupBox6.Controls.Add(Me.Label51)
-        Me.GroupBox6.Location = New System.Drawing.Point(604, 33)
+        Me.GroupBox6.Location = New System.Drawing.Point(478, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox6.TabIndex = 49
+        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.TabIndex = 52
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 20)
+        Me.Label2.Location = New System.Drawing.Point(134, 469)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 0
+        Me.Label2.TabIndex = 53
         Me.Label2.Text = "Label2"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 20)
+        Me.Label51.Location = New System.Drawing.Point(260, 469)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 1
+        Me.Label51.TabIndex = 54
         Me.Label51.Text = "Label51"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(824, 426)
+        Me.Label52.Location = New System.Drawing.Point(386, 469)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 50
+        Me.Label52.TabIndex = 55
         Me.Label52.Text = "Label52"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(8, 452)
+        Me.Label53.Location = New System.Drawing.Point(512, 469)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 51
+        Me.Label53.TabIndex = 56
         Me.Label53.Text = "Label53"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label54)
-        Me.GroupBox7.Controls.Add(Me.Label55)
-        Me.GroupBox7.Controls.Add(Me.Label58)
-        Me.GroupBox7.Location = New System.Drawing.Point(8, 33)
+        Me.GroupBox7.Location = New System.Drawing.Point(684, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 52
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 57
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 20)
+        Me.Label54.Location = New System.Drawing.Point(638, 469)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 0
+        Me.Label54.TabIndex = 58
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(134, 20)
+        Me.Label55.Location = New System.Drawing.Point(764, 469)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 1
+        Me.Label55.TabIndex = 59
         Me.Label55.Text = "Label55"
-        '
-        'Label58
-        '
-        Me.Label58.Location = New System.Drawing.Point(8, 46)
-        Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 2
-        Me.Label58.Text = "Label58"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(134, 452)
+        Me.Label56.Location = New System.Drawing.Point(8, 495)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 53
+        Me.Label56.TabIndex = 60
         Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(260, 452)
+        Me.Label57.Location = New System.Drawing.Point(134, 495)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 54
+        Me.Label57.TabIndex = 61
         Me.Label57.Text = "Label57"
+        '
+        'Label58
+        '
+        Me.Label58.Location = New System.Drawing.Point(260, 495)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(120, 20)
+        Me.Label58.TabIndex = 62
+        Me.Label58.Text = "Label58"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(386, 452)
+        Me.Button5.Location = New System.Drawing.Point(386, 495)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 55
+        Me.Button5.TabIndex = 63
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(492, 452)
+        Me.Button6.Location = New System.Drawing.Point(492, 495)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 56
+        Me.Button6.TabIndex = 64
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(598, 452)
+        Me.Button7.Location = New System.Drawing.Point(598, 495)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 57
+        Me.Button7.TabIndex = 65
         Me.Button7.Text = "Button7"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(704, 452)
+        Me.Button8.Location = New System.Drawing.Point(704, 495)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 58
+        Me.Button8.TabIndex = 66
         Me.Button8.Text = "Button8"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(810, 452)
+        Me.Button9.Location = New System.Drawing.Point(810, 495)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 59
+        Me.Button9.TabIndex = 67
         Me.Button9.Text = "Button9"
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(8, 484)
+        Me.Button10.Location = New System.Drawing.Point(8, 527)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
-        Me.Button10.TabIndex = 60
+        Me.Button10.TabIndex = 68
         Me.Button10.Text = "Button10"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(114, 484)
+        Me.Button11.Location = New System.Drawing.Point(114, 527)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 61
+        Me.Button11.TabIndex = 69
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(220, 484)
+        Me.Button12.Location = New System.Drawing.Point(220, 527)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 62
+        Me.Button12.TabIndex = 70
         Me.Button12.Text = "Button12"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(326, 484)
+        Me.Button13.Location = New System.Drawing.Point(326, 527)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 63
+        Me.Button13.TabIndex = 71
         Me.Button13.Text = "Button13"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(432, 484)
+        Me.Button14.Location = New System.Drawing.Point(432, 527)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 64
+        Me.Button14.TabIndex = 72
         Me.Button14.Text = "Button14"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(538, 484)
+        Me.Button17.Location = New System.Drawing.Point(538, 527)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 65
+        Me.Button17.TabIndex = 73
         Me.Button17.Text = "Button17"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(644, 484)
+        Me.Button18.Location = New System.Drawing.Point(644, 527)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 66
+        Me.Button18.TabIndex = 74
         Me.Button18.Text = "Button18"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(750, 484)
+        Me.ProgressBar1.Location = New System.Drawing.Point(750, 527)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 67
+        Me.ProgressBar1.TabIndex = 75
         '
         'GroupBox9
         '
-        Me.GroupBox9.Location = New System.Drawing.Point(276, 33)
+        Me.GroupBox9.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox9.TabIndex = 68
+        Me.GroupBox9.TabIndex = 76
         Me.GroupBox9.Text = "GroupBox9"
         Me.GroupBox9.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(8, 516)
+        Me.Label77.Location = New System.Drawing.Point(8, 559)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
-        Me.Label77.TabIndex = 69
+        Me.Label77.TabIndex = 77
         Me.Label77.Text = "Label77"
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(134, 516)
+        Me.Label75.Location = New System.Drawing.Point(134, 559)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
-        Me.Label75.TabIndex = 70
+        Me.Label75.TabIndex = 78
         Me.Label75.Text = "Label75"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(260, 516)
+        Me.Button19.Location = New System.Drawing.Point(260, 559)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
-        Me.Button19.TabIndex = 71
+        Me.Button19.TabIndex = 79
         Me.Button19.Text = "Button19"
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(366, 516)
+        Me.Label76.Location = New System.Drawing.Point(366, 559)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
-        Me.Label76.TabIndex = 72
+        Me.Label76.TabIndex = 80
         Me.Label76.Text = "Label76"
         '
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(492, 516)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(492, 559)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
-        Me.DomainUpDown1.TabIndex = 73
+        Me.DomainUpDown1.TabIndex = 81
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(618, 516)
+        Me.Label207.Location = New System.Drawing.Point(618, 559)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
-        Me.Label207.TabIndex = 74
+        Me.Label207.TabIndex = 82
         Me.Label207.Text = "Label207"
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(744, 516)
+        Me.Label78.Location = New System.Drawing.Point(744, 559)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
-        Me.Label78.TabIndex = 75
+        Me.Label78.TabIndex = 83
         Me.Label78.Text = ""
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(8, 548)
+        Me.Label79.Location = New System.Drawing.Point(8, 591)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
-        Me.Label79.TabIndex = 76
+        Me.Label79.TabIndex = 84
         Me.Label79.Text = "Label79"
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
-        Me.GroupBox11.Location = New System.Drawing.Point(134, 548)
+        Me.GroupBox11.Location = New System.Drawing.Point(134, 591)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox11.TabIndex = 77
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.TabIndex = 85
         Me.GroupBox11.Text = "GroupBox11"
-        '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(276, 548)
+        Me.Label80.Location = New System.Drawing.Point(340, 591)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
-        Me.Label80.TabIndex = 78
+        Me.Label80.TabIndex = 86
         Me.Label80.Text = "Label80"
+        '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(466, 591)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 87
+        Me.Label81.Text = "Label81"
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(402, 548)
+        Me.Button20.Location = New System.Drawing.Point(592, 591)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 79
+        Me.Button20.TabIndex = 88
         Me.Button20.Text = "Button20"
         '
         'MenuStrip1
@@ -948,7 +948,7 @@ Partial Class Form8
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 80
+        Me.MenuStrip1.TabIndex = 89
         '
         'ToolStripMenuItem01
         '
@@ -992,150 +992,156 @@ Partial Class Form8
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(508, 548)
+        Me.Label15.Location = New System.Drawing.Point(698, 591)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 81
+        Me.Label15.TabIndex = 90
         Me.Label15.Text = "Label15"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(634, 548)
+        Me.Label13.Location = New System.Drawing.Point(824, 591)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 82
+        Me.Label13.TabIndex = 91
         Me.Label13.Text = "Label13"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(760, 548)
+        Me.Label14.Location = New System.Drawing.Point(8, 657)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 83
+        Me.Label14.TabIndex = 92
         Me.Label14.Text = "Label14"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(8, 602)
+        Me.Label16.Location = New System.Drawing.Point(134, 657)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 84
+        Me.Label16.TabIndex = 93
         Me.Label16.Text = "Label16"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(134, 602)
+        Me.PictureBox1.Location = New System.Drawing.Point(260, 657)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 85
+        Me.PictureBox1.TabIndex = 94
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(240, 602)
+        Me.Label38.Location = New System.Drawing.Point(366, 657)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 86
+        Me.Label38.TabIndex = 95
         Me.Label38.Text = "Label38"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label23)
-        Me.GroupBox4.Location = New System.Drawing.Point(366, 602)
+        Me.GroupBox4.Location = New System.Drawing.Point(492, 657)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox4.TabIndex = 87
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 96
         Me.GroupBox4.Text = "GroupBox4"
-        '
-        'Label23
-        '
-        Me.Label23.Location = New System.Drawing.Point(8, 20)
-        Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 0
-        Me.Label23.Text = "Label23"
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(508, 602)
+        Me.Label71.Location = New System.Drawing.Point(698, 657)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 88
+        Me.Label71.TabIndex = 97
         Me.Label71.Text = "Label71"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(634, 602)
+        Me.Label29.Location = New System.Drawing.Point(824, 657)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 89
+        Me.Label29.TabIndex = 98
         Me.Label29.Text = "Label29"
+        '
+        'Label30
+        '
+        Me.Label30.Location = New System.Drawing.Point(8, 743)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(120, 20)
+        Me.Label30.TabIndex = 99
+        Me.Label30.Text = "Label30"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(760, 602)
+        Me.Label1.Location = New System.Drawing.Point(134, 743)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 90
+        Me.Label1.TabIndex = 100
         Me.Label1.Text = "Label1"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(8, 688)
+        Me.Label42.Location = New System.Drawing.Point(260, 743)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 91
+        Me.Label42.TabIndex = 101
         Me.Label42.Text = "Label42"
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(386, 743)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 102
+        Me.Label43.Text = "Label43"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(134, 688)
+        Me.Label4.Location = New System.Drawing.Point(512, 743)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 92
+        Me.Label4.TabIndex = 103
         Me.Label4.Text = "Label4"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(260, 688)
+        Me.Label5.Location = New System.Drawing.Point(638, 743)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 93
+        Me.Label5.TabIndex = 104
         Me.Label5.Text = "Label5"
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(386, 688)
+        Me.Label8.Location = New System.Drawing.Point(764, 743)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 94
+        Me.Label8.TabIndex = 105
         Me.Label8.Text = "Label8"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(512, 688)
+        Me.Label3.Location = New System.Drawing.Point(8, 769)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 95
+        Me.Label3.TabIndex = 106
         Me.Label3.Text = "Label3"
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(638, 688)
+        Me.Button51.Location = New System.Drawing.Point(134, 769)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 96
+        Me.Button51.TabIndex = 107
         Me.Button51.Text = "Button51"
         '
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.GroupBox3.Controls.Add(Me.ListBox1)
-        Me.GroupBox3.Controls.Add(Me.Label43)
         Me.GroupBox3.Controls.Add(Me.Label41)
-        Me.GroupBox3.Location = New System.Drawing.Point(482, 33)
+        Me.GroupBox3.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 175)
-        Me.GroupBox3.TabIndex = 97
+        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
+        Me.GroupBox3.TabIndex = 108
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
@@ -1153,20 +1159,12 @@ Partial Class Form8
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
         Me.ListBox1.TabIndex = 1
         '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(214, 46)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 2
-        Me.Label43.Text = "Label43"
-        '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(8, 147)
+        Me.Label41.Location = New System.Drawing.Point(214, 46)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 3
+        Me.Label41.TabIndex = 2
         Me.Label41.Text = "Label41"
         '
         'MenuItem3
@@ -1187,70 +1185,61 @@ Partial Class Form8
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label30)
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(8, 33)
+        Me.GroupBox1.Location = New System.Drawing.Point(562, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox1.TabIndex = 98
+        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.TabIndex = 109
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
-        'Label30
-        '
-        Me.Label30.Location = New System.Drawing.Point(8, 20)
-        Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 0
-        Me.Label30.Text = "Label30"
-        '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(134, 20)
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 1
+        Me.Label28.TabIndex = 0
         Me.Label28.Text = ""
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(744, 688)
+        Me.Label26.Location = New System.Drawing.Point(240, 769)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 99
+        Me.Label26.TabIndex = 110
         Me.Label26.Text = "Label26"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 720)
+        Me.Label27.Location = New System.Drawing.Point(366, 769)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 100
+        Me.Label27.TabIndex = 111
         Me.Label27.Text = "Label27"
         '
         'GroupBox2
         '
-        Me.GroupBox2.Location = New System.Drawing.Point(276, 33)
+        Me.GroupBox2.Location = New System.Drawing.Point(704, 33)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
-        Me.GroupBox2.TabIndex = 101
+        Me.GroupBox2.TabIndex = 112
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(134, 720)
+        Me.Label7.Location = New System.Drawing.Point(492, 769)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 102
+        Me.Label7.TabIndex = 113
         Me.Label7.Text = "Label7"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(260, 720)
+        Me.Label64.Location = New System.Drawing.Point(618, 769)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 103
+        Me.Label64.TabIndex = 114
         Me.Label64.Text = "Label64"
         '
         'ToolTip1
@@ -1277,6 +1266,7 @@ Partial Class Form8
         Me.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.GroupBox12)
         Me.Controls.Add(Me.Label84)
+        Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
         Me.Controls.Add(Me.Label86)
         Me.Controls.Add(Me.Button21)
@@ -1316,14 +1306,21 @@ Partial Class Form8
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.TextBox11)
+        Me.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label39)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label47)
+        Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label50)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
+        Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label55)
         Me.Controls.Add(Me.Label56)
         Me.Controls.Add(Me.Label57)
+        Me.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Button7)
@@ -1347,6 +1344,7 @@ Partial Class Form8
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.Label13)
@@ -1357,8 +1355,10 @@ Partial Class Form8
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label71)
         Me.Controls.Add(Me.Label29)
+        Me.Controls.Add(Me.Label30)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label42)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label8)

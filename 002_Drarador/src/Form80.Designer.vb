@@ -65,7 +65,6 @@ Partial Class Form80
         Me.components = New System.ComponentModel.Container()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.ComboBox5 = New System.Windows.Forms.ComboBox()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.ComboBox4 = New System.Windows.Forms.ComboBox()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
@@ -80,6 +79,7 @@ Partial Class Form80
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.CheckBox5 = New System.Windows.Forms.CheckBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.GroupBox23 = New System.Windows.Forms.GroupBox()
         Me.Button52 = New System.Windows.Forms.Button()
         Me.Button51 = New System.Windows.Forms.Button()
@@ -185,11 +185,10 @@ Partial Class Form80
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.ComboBox5)
-        Me.GroupBox3.Controls.Add(Me.Button1)
         Me.GroupBox3.Controls.Add(Me.Button2)
         Me.GroupBox3.Location = New System.Drawing.Point(8, 83)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(272, 86)
+        Me.GroupBox3.Size = New System.Drawing.Size(272, 54)
         Me.GroupBox3.TabIndex = 0
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
@@ -201,20 +200,12 @@ Partial Class Form80
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox5.TabIndex = 0
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(164, 20)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
-        '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(8, 52)
+        Me.Button2.Location = New System.Drawing.Point(164, 20)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 2
+        Me.Button2.TabIndex = 1
         Me.Button2.Text = "Button2"
         '
         'ComboBox4
@@ -315,13 +306,21 @@ Partial Class Form80
         Me.CheckBox5.TabIndex = 13
         Me.CheckBox5.Text = "CheckBox5"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(610, 136)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 14
+        Me.Button1.Text = "Button1"
+        '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(286, 83)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 14
+        Me.GroupBox23.TabIndex = 15
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -335,57 +334,57 @@ Partial Class Form80
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(610, 136)
+        Me.Button51.Location = New System.Drawing.Point(716, 136)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 15
+        Me.Button51.TabIndex = 16
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(716, 136)
+        Me.Label218.Location = New System.Drawing.Point(822, 136)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 16
+        Me.Label218.TabIndex = 17
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(842, 136)
+        Me.Label186.Location = New System.Drawing.Point(8, 292)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 17
+        Me.Label186.TabIndex = 18
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(8, 292)
+        Me.Label185.Location = New System.Drawing.Point(134, 292)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 18
+        Me.Label185.TabIndex = 19
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(134, 292)
+        Me.Label191.Location = New System.Drawing.Point(260, 292)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 19
+        Me.Label191.TabIndex = 20
         Me.Label191.Text = "Label191"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(260, 292)
+        Me.ComboBox19.Location = New System.Drawing.Point(386, 292)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 20
+        Me.ComboBox19.TabIndex = 21
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(416, 292)
+        Me.Label1.Location = New System.Drawing.Point(542, 292)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 21
+        Me.Label1.TabIndex = 22
         Me.Label1.Text = "Label1"
         '
         'GroupBox14
@@ -394,7 +393,7 @@ Partial Class Form80
         Me.GroupBox14.Location = New System.Drawing.Point(408, 83)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(216, 123)
-        Me.GroupBox14.TabIndex = 22
+        Me.GroupBox14.TabIndex = 23
         Me.GroupBox14.Text = "GroupBox14"
         Me.GroupBox14.Visible = False
         '
@@ -407,104 +406,104 @@ Partial Class Form80
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(542, 292)
+        Me.CheckBox2.Location = New System.Drawing.Point(668, 292)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 23
+        Me.CheckBox2.TabIndex = 24
         Me.CheckBox2.Text = "CheckBox2"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(688, 292)
+        Me.Label31.Location = New System.Drawing.Point(814, 292)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 24
+        Me.Label31.TabIndex = 25
         Me.Label31.Text = ""
         '
         'Label175
         '
-        Me.Label175.Location = New System.Drawing.Point(814, 292)
+        Me.Label175.Location = New System.Drawing.Point(8, 319)
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
-        Me.Label175.TabIndex = 25
+        Me.Label175.TabIndex = 26
         Me.Label175.Text = "Label175"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(8, 319)
+        Me.Button5.Location = New System.Drawing.Point(134, 319)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 26
+        Me.Button5.TabIndex = 27
         Me.Button5.Text = "Button5"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(114, 319)
+        Me.TextBox5.Location = New System.Drawing.Point(240, 319)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 27
+        Me.TextBox5.TabIndex = 28
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(270, 319)
+        Me.Label2.Location = New System.Drawing.Point(396, 319)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 28
+        Me.Label2.TabIndex = 29
         Me.Label2.Text = "Label2"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(396, 319)
+        Me.PictureBox1.Location = New System.Drawing.Point(522, 319)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 29
+        Me.PictureBox1.TabIndex = 30
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(502, 319)
+        Me.Label3.Location = New System.Drawing.Point(628, 319)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 30
+        Me.Label3.TabIndex = 31
         Me.Label3.Text = "Label3"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(628, 319)
+        Me.Label48.Location = New System.Drawing.Point(754, 319)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 31
+        Me.Label48.TabIndex = 32
         Me.Label48.Text = ""
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(754, 319)
+        Me.Label216.Location = New System.Drawing.Point(8, 405)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(120, 20)
-        Me.Label216.TabIndex = 32
+        Me.Label216.TabIndex = 33
         Me.Label216.Text = ""
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(8, 405)
+        Me.Label49.Location = New System.Drawing.Point(134, 405)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 33
+        Me.Label49.TabIndex = 34
         Me.Label49.Text = "Label49"
         '
         'Label217
         '
-        Me.Label217.Location = New System.Drawing.Point(134, 405)
+        Me.Label217.Location = New System.Drawing.Point(260, 405)
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
-        Me.Label217.TabIndex = 34
+        Me.Label217.TabIndex = 35
         Me.Label217.Text = "Label217"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 405)
+        Me.Label7.Location = New System.Drawing.Point(386, 405)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 35
+        Me.Label7.TabIndex = 36
         Me.Label7.Text = "Label7"
         '
         'DataGridView1
@@ -515,7 +514,7 @@ Partial Class Form80
         Me.DataGridView1.Location = New System.Drawing.Point(8, 431)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGridView1.TabIndex = 36
+        Me.DataGridView1.TabIndex = 37
         '
         'Column7
         '
@@ -708,7 +707,7 @@ Partial Class Form80
         Me.ProgressBar1.Location = New System.Drawing.Point(774, 431)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 37
+        Me.ProgressBar1.TabIndex = 38
         '
         'MenuStrip1
         '
@@ -716,7 +715,7 @@ Partial Class Form80
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 38
+        Me.MenuStrip1.TabIndex = 39
         '
         'ToolStripButton1
         '
@@ -793,7 +792,7 @@ Partial Class Form80
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 39
+        Me.ToolStrip1.TabIndex = 40
         '
         'ToolStrip2
         '
@@ -801,7 +800,7 @@ Partial Class Form80
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 50)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip2.TabIndex = 40
+        Me.ToolStrip2.TabIndex = 41
         '
         'ToolStripButton4
         '
@@ -838,7 +837,7 @@ Partial Class Form80
         Me.Label29.Location = New System.Drawing.Point(8, 637)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 41
+        Me.Label29.TabIndex = 42
         Me.Label29.Text = ""
         '
         'ToolTip1
@@ -890,6 +889,7 @@ Partial Class Form80
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.CheckBox5)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label218)
         Me.Controls.Add(Me.Label186)

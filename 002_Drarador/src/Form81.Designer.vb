@@ -107,13 +107,13 @@ Partial Class Form81
         Me.RadioButton4 = New System.Windows.Forms.RadioButton()
         Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.RadioButton9 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
         Me.Label21 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
         Me.RadioButton10 = New System.Windows.Forms.RadioButton()
         Me.RadioButton5 = New System.Windows.Forms.RadioButton()
         Me.RadioButton6 = New System.Windows.Forms.RadioButton()
@@ -392,200 +392,202 @@ Partial Class Form81
         Me.RadioButton9.TabIndex = 17
         Me.RadioButton9.Text = "RadioButton9"
         '
-        'RadioButton7
-        '
-        Me.RadioButton7.Location = New System.Drawing.Point(750, 86)
-        Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton7.TabIndex = 18
-        Me.RadioButton7.Text = "RadioButton7"
-        '
-        'RadioButton8
-        '
-        Me.RadioButton8.Location = New System.Drawing.Point(8, 150)
-        Me.RadioButton8.Name = "RadioButton8"
-        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton8.TabIndex = 19
-        Me.RadioButton8.Text = "RadioButton8"
-        '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(154, 150)
+        Me.Label21.Location = New System.Drawing.Point(750, 86)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 20
+        Me.Label21.TabIndex = 18
         Me.Label21.Text = "Label21"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(280, 150)
+        Me.Label5.Location = New System.Drawing.Point(8, 150)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 21
+        Me.Label5.TabIndex = 19
         Me.Label5.Text = "Label5"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(406, 150)
+        Me.Label4.Location = New System.Drawing.Point(134, 150)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 22
+        Me.Label4.TabIndex = 20
         Me.Label4.Text = "Label4"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(532, 150)
+        Me.Label15.Location = New System.Drawing.Point(260, 150)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 23
+        Me.Label15.TabIndex = 21
         Me.Label15.Text = "Label15"
         '
         'Panel1
         '
+        Me.Panel1.Controls.Add(Me.RadioButton7)
+        Me.Panel1.Controls.Add(Me.RadioButton8)
         Me.Panel1.Controls.Add(Me.RadioButton10)
         Me.Panel1.Controls.Add(Me.RadioButton5)
         Me.Panel1.Controls.Add(Me.RadioButton6)
-        Me.Panel1.Location = New System.Drawing.Point(658, 150)
+        Me.Panel1.Location = New System.Drawing.Point(386, 150)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(298, 58)
-        Me.Panel1.TabIndex = 24
+        Me.Panel1.Size = New System.Drawing.Size(298, 84)
+        Me.Panel1.TabIndex = 22
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton7.TabIndex = 0
+        Me.RadioButton7.Text = "RadioButton7"
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton8.TabIndex = 1
+        Me.RadioButton8.Text = "RadioButton8"
         '
         'RadioButton10
         '
-        Me.RadioButton10.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton10.Location = New System.Drawing.Point(6, 32)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton10.TabIndex = 0
+        Me.RadioButton10.TabIndex = 2
         Me.RadioButton10.Text = "RadioButton10"
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton5.Location = New System.Drawing.Point(152, 32)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton5.TabIndex = 1
+        Me.RadioButton5.TabIndex = 3
         Me.RadioButton5.Text = "RadioButton5"
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(6, 32)
+        Me.RadioButton6.Location = New System.Drawing.Point(6, 58)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton6.TabIndex = 2
+        Me.RadioButton6.TabIndex = 4
         Me.RadioButton6.Text = "RadioButton6"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(8, 214)
+        Me.Label16.Location = New System.Drawing.Point(690, 150)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 25
+        Me.Label16.TabIndex = 23
         Me.Label16.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 214)
+        Me.Label18.Location = New System.Drawing.Point(816, 150)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 26
+        Me.Label18.TabIndex = 24
         Me.Label18.Text = "Label18"
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(260, 214)
+        Me.Label2.Location = New System.Drawing.Point(8, 240)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 27
+        Me.Label2.TabIndex = 25
         Me.Label2.Text = ""
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(386, 214)
+        Me.Label17.Location = New System.Drawing.Point(134, 240)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 28
+        Me.Label17.TabIndex = 26
         Me.Label17.Text = ""
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(512, 214)
+        Me.Label1.Location = New System.Drawing.Point(260, 240)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 29
+        Me.Label1.TabIndex = 27
         Me.Label1.Text = "Label1"
         '
         'ListView1
         '
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(8, 240)
+        Me.ListView1.Location = New System.Drawing.Point(386, 240)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.Size = New System.Drawing.Size(450, 150)
-        Me.ListView1.TabIndex = 30
+        Me.ListView1.TabIndex = 28
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(464, 240)
+        Me.Button1.Location = New System.Drawing.Point(842, 240)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 31
+        Me.Button1.TabIndex = 29
         Me.Button1.Text = "Button1"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(570, 240)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 396)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 32
+        Me.ComboBox1.TabIndex = 30
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(726, 240)
+        Me.Button2.Location = New System.Drawing.Point(164, 396)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 33
+        Me.Button2.TabIndex = 31
         Me.Button2.Text = "Button2"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(832, 240)
+        Me.Label3.Location = New System.Drawing.Point(270, 396)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 34
+        Me.Label3.TabIndex = 32
         Me.Label3.Text = "Label3"
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 396)
+        Me.Label9.Location = New System.Drawing.Point(396, 396)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 35
+        Me.Label9.TabIndex = 33
         Me.Label9.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 396)
+        Me.Label11.Location = New System.Drawing.Point(522, 396)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 36
+        Me.Label11.TabIndex = 34
         Me.Label11.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(260, 396)
+        Me.Label10.Location = New System.Drawing.Point(648, 396)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 37
+        Me.Label10.TabIndex = 35
         Me.Label10.Text = ""
         '
         'TabControl1
         '
         Me.TabControl1.Controls.Add(Me.TabControlPanel1)
         Me.TabControl1.Controls.Add(Me.TabControlPanel2)
-        Me.TabControl1.Location = New System.Drawing.Point(8, 422)
+        Me.TabControl1.Location = New System.Drawing.Point(8, 428)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.Size = New System.Drawing.Size(962, 70)
-        Me.TabControl1.TabIndex = 38
+        Me.TabControl1.TabIndex = 36
         Me.TabControl1.SelectedTabIndex = 0
         Me.TabControl1.Tabs.Add(Me.TabItem1)
         Me.TabControl1.Tabs.Add(Me.TabItem2)
@@ -620,383 +622,383 @@ Partial Class Form81
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(8, 498)
+        Me.ComboBox3.Location = New System.Drawing.Point(8, 504)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 39
+        Me.ComboBox3.TabIndex = 37
         '
         'ComboBox2
         '
         Me.ComboBox2.Items.AddRange(New Object() {"السعودية", "الإمارات", "البحرين", "قطر", "الكويت", "سلطنة عمان", "مصر", "سورية"})
-        Me.ComboBox2.Location = New System.Drawing.Point(164, 498)
+        Me.ComboBox2.Location = New System.Drawing.Point(164, 504)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 40
+        Me.ComboBox2.TabIndex = 38
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(320, 498)
+        Me.Label27.Location = New System.Drawing.Point(320, 504)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 41
+        Me.Label27.TabIndex = 39
         Me.Label27.Text = "Label27"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(446, 498)
+        Me.TextBox10.Location = New System.Drawing.Point(446, 504)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 42
+        Me.TextBox10.TabIndex = 40
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(602, 498)
+        Me.TextBox9.Location = New System.Drawing.Point(602, 504)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 43
+        Me.TextBox9.TabIndex = 41
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(758, 498)
+        Me.Label26.Location = New System.Drawing.Point(758, 504)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 44
+        Me.Label26.TabIndex = 42
         Me.Label26.Text = "Label26"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(8, 525)
+        Me.TextBox8.Location = New System.Drawing.Point(8, 531)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 45
+        Me.TextBox8.TabIndex = 43
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(164, 525)
+        Me.Label25.Location = New System.Drawing.Point(164, 531)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 46
+        Me.Label25.TabIndex = 44
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(290, 525)
+        Me.Label24.Location = New System.Drawing.Point(290, 531)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 47
+        Me.Label24.TabIndex = 45
         Me.Label24.Text = "Label24"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(416, 525)
+        Me.Label23.Location = New System.Drawing.Point(416, 531)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 48
+        Me.Label23.TabIndex = 46
         Me.Label23.Text = "Label23"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(542, 525)
+        Me.TextBox5.Location = New System.Drawing.Point(542, 531)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 49
+        Me.TextBox5.TabIndex = 47
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(698, 525)
+        Me.Label22.Location = New System.Drawing.Point(698, 531)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 50
+        Me.Label22.TabIndex = 48
         Me.Label22.Text = "Label22"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(824, 525)
+        Me.TextBox4.Location = New System.Drawing.Point(824, 531)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 51
+        Me.TextBox4.TabIndex = 49
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 551)
+        Me.Label19.Location = New System.Drawing.Point(8, 557)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 52
+        Me.Label19.TabIndex = 50
         Me.Label19.Text = "Label19"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(134, 551)
+        Me.Label13.Location = New System.Drawing.Point(134, 557)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 53
+        Me.Label13.TabIndex = 51
         Me.Label13.Text = "Label13"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(260, 551)
+        Me.Label20.Location = New System.Drawing.Point(260, 557)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 54
+        Me.Label20.TabIndex = 52
         Me.Label20.Text = "Label20"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(386, 551)
+        Me.Label33.Location = New System.Drawing.Point(386, 557)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 55
+        Me.Label33.TabIndex = 53
         Me.Label33.Text = "Label33"
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(512, 551)
+        Me.Label30.Location = New System.Drawing.Point(512, 557)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 56
+        Me.Label30.TabIndex = 54
         Me.Label30.Text = "Label30"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(638, 551)
+        Me.Label32.Location = New System.Drawing.Point(638, 557)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 57
+        Me.Label32.TabIndex = 55
         Me.Label32.Text = "Label32"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(764, 551)
+        Me.Label28.Location = New System.Drawing.Point(764, 557)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 58
+        Me.Label28.TabIndex = 56
         Me.Label28.Text = "Label28"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(8, 577)
+        Me.Label29.Location = New System.Drawing.Point(8, 583)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 59
+        Me.Label29.TabIndex = 57
         Me.Label29.Text = "Label29"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(134, 577)
+        Me.Label34.Location = New System.Drawing.Point(134, 583)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 60
+        Me.Label34.TabIndex = 58
         Me.Label34.Text = "Label34"
         '
         'ButtonX3
         '
-        Me.ButtonX3.Location = New System.Drawing.Point(260, 577)
+        Me.ButtonX3.Location = New System.Drawing.Point(260, 583)
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX3.TabIndex = 61
+        Me.ButtonX3.TabIndex = 59
         Me.ButtonX3.Text = "ButtonX3"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(366, 577)
+        Me.Label35.Location = New System.Drawing.Point(366, 583)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 62
+        Me.Label35.TabIndex = 60
         Me.Label35.Text = "Label35"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(492, 577)
+        Me.Label38.Location = New System.Drawing.Point(492, 583)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 63
+        Me.Label38.TabIndex = 61
         Me.Label38.Text = "Label38"
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(618, 577)
+        Me.Label43.Location = New System.Drawing.Point(618, 583)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 64
+        Me.Label43.TabIndex = 62
         Me.Label43.Text = "Label43"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(744, 577)
+        Me.Label42.Location = New System.Drawing.Point(744, 583)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 65
+        Me.Label42.TabIndex = 63
         Me.Label42.Text = "Label42"
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(8, 609)
+        Me.Label41.Location = New System.Drawing.Point(8, 615)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 66
+        Me.Label41.TabIndex = 64
         Me.Label41.Text = "Label41"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(134, 609)
+        Me.Label40.Location = New System.Drawing.Point(134, 615)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 67
+        Me.Label40.TabIndex = 65
         Me.Label40.Text = "Label40"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(260, 609)
+        Me.Label39.Location = New System.Drawing.Point(260, 615)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 68
+        Me.Label39.TabIndex = 66
         Me.Label39.Text = "Label39"
         '
         'Panel3
         '
-        Me.Panel3.Location = New System.Drawing.Point(386, 609)
+        Me.Panel3.Location = New System.Drawing.Point(386, 615)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(200, 40)
-        Me.Panel3.TabIndex = 69
+        Me.Panel3.TabIndex = 67
         '
         'ButtonX4
         '
-        Me.ButtonX4.Location = New System.Drawing.Point(592, 609)
+        Me.ButtonX4.Location = New System.Drawing.Point(592, 615)
         Me.ButtonX4.Name = "ButtonX4"
         Me.ButtonX4.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX4.TabIndex = 70
+        Me.ButtonX4.TabIndex = 68
         Me.ButtonX4.Text = "ButtonX4"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(698, 609)
+        Me.Label44.Location = New System.Drawing.Point(698, 615)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 71
+        Me.Label44.TabIndex = 69
         Me.Label44.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(824, 609)
+        Me.Label45.Location = New System.Drawing.Point(824, 615)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 72
+        Me.Label45.TabIndex = 70
         Me.Label45.Text = "Label45"
         '
         'ButtonX6
         '
-        Me.ButtonX6.Location = New System.Drawing.Point(8, 655)
+        Me.ButtonX6.Location = New System.Drawing.Point(8, 661)
         Me.ButtonX6.Name = "ButtonX6"
         Me.ButtonX6.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX6.TabIndex = 73
+        Me.ButtonX6.TabIndex = 71
         Me.ButtonX6.Text = "ButtonX6"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(114, 655)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(114, 661)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 74
+        Me.DateTimePicker1.TabIndex = 72
         '
         'ComboBox4
         '
         Me.ComboBox4.Items.AddRange(New Object() {"ترخيص نقاط بيع محدود", "ترخيص ادارة املاك محدود", "ترخيص محاسبة عامة", "ترخيص محاسبة ومستودعات", "ترخيص محاسبة وتكاليف صناعية عامة", "ترخيص محاسبة وتكاليف صناعية متقدمة"})
-        Me.ComboBox4.Location = New System.Drawing.Point(270, 655)
+        Me.ComboBox4.Location = New System.Drawing.Point(270, 661)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 75
+        Me.ComboBox4.TabIndex = 73
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(426, 655)
+        Me.Label46.Location = New System.Drawing.Point(426, 661)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 76
+        Me.Label46.TabIndex = 74
         Me.Label46.Text = "Label46"
         '
         'ComboBox5
         '
         Me.ComboBox5.Items.AddRange(New Object() {"ترخيص اونلاين جديد  ثابت على الجهاز", "ترخيص محلي جديد ثابت على الجهاز", "USBترخيص جديد متحرك دنغل"})
-        Me.ComboBox5.Location = New System.Drawing.Point(552, 655)
+        Me.ComboBox5.Location = New System.Drawing.Point(552, 661)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 77
+        Me.ComboBox5.TabIndex = 75
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(708, 655)
+        Me.Label36.Location = New System.Drawing.Point(708, 661)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 78
+        Me.Label36.TabIndex = 76
         Me.Label36.Text = "Label36"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(834, 655)
+        Me.Label51.Location = New System.Drawing.Point(834, 661)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 79
+        Me.Label51.TabIndex = 77
         Me.Label51.Text = "Label51"
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(8, 687)
+        Me.Label50.Location = New System.Drawing.Point(8, 693)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 80
+        Me.Label50.TabIndex = 78
         Me.Label50.Text = "Label50"
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(134, 687)
+        Me.Label49.Location = New System.Drawing.Point(134, 693)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 81
+        Me.Label49.TabIndex = 79
         Me.Label49.Text = "Label49"
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(260, 687)
+        Me.ComboBox7.Location = New System.Drawing.Point(260, 693)
         Me.ComboBox7.Name = "ComboBox7"
         Me.ComboBox7.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox7.TabIndex = 82
+        Me.ComboBox7.TabIndex = 80
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(416, 687)
+        Me.Label48.Location = New System.Drawing.Point(416, 693)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 83
+        Me.Label48.TabIndex = 81
         Me.Label48.Text = "Label48"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(542, 687)
+        Me.Label47.Location = New System.Drawing.Point(542, 693)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 84
+        Me.Label47.TabIndex = 82
         Me.Label47.Text = "Label47"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(668, 687)
+        Me.TextBox6.Location = New System.Drawing.Point(668, 693)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 85
+        Me.TextBox6.TabIndex = 83
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(824, 687)
+        Me.ComboBox6.Location = New System.Drawing.Point(824, 693)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 86
+        Me.ComboBox6.TabIndex = 84
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(8, 714)
+        Me.Label37.Location = New System.Drawing.Point(8, 720)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 87
+        Me.Label37.TabIndex = 85
         Me.Label37.Text = "Label37"
         '
         'ImageList1
@@ -1051,8 +1053,6 @@ Partial Class Form81
         Me.Controls.Add(Me.RadioButton15)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.RadioButton9)
-        Me.Controls.Add(Me.RadioButton7)
-        Me.Controls.Add(Me.RadioButton8)
         Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label4)

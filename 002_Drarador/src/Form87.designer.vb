@@ -128,13 +128,15 @@ Partial Class Form87
         Me.TextBox82 = New System.Windows.Forms.TextBox()
         Me.Label96 = New System.Windows.Forms.Label()
         Me.Panel5 = New System.Windows.Forms.Panel()
-        Me.RadioButton42 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton41 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.Label120 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Panel6 = New System.Windows.Forms.Panel()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
         Me.Panel10 = New System.Windows.Forms.Panel()
         Me.TextBox73 = New System.Windows.Forms.TextBox()
         Me.Label107 = New System.Windows.Forms.Label()
@@ -161,8 +163,9 @@ Partial Class Form87
         Me.Label128 = New System.Windows.Forms.Label()
         Me.TextBox104 = New System.Windows.Forms.TextBox()
         Me.Label129 = New System.Windows.Forms.Label()
-        Me.Label9 = New System.Windows.Forms.Label()
         Me.RadioButton3 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.Label9 = New System.Windows.Forms.Label()
         Me.Panel8 = New System.Windows.Forms.Panel()
         Me.TextBox16 = New System.Windows.Forms.TextBox()
         Me.TextBox79 = New System.Windows.Forms.TextBox()
@@ -171,16 +174,15 @@ Partial Class Form87
         Me.TextBox80 = New System.Windows.Forms.TextBox()
         Me.TextBox81 = New System.Windows.Forms.TextBox()
         Me.Label110 = New System.Windows.Forms.Label()
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton11 = New System.Windows.Forms.RadioButton()
         Me.RadioButton9 = New System.Windows.Forms.RadioButton()
         Me.RadioButton10 = New System.Windows.Forms.RadioButton()
         Me.Label51 = New System.Windows.Forms.Label()
         Me.Label53 = New System.Windows.Forms.Label()
         Me.Label54 = New System.Windows.Forms.Label()
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.Panel7 = New System.Windows.Forms.Panel()
+        Me.RadioButton57 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton58 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton61 = New System.Windows.Forms.RadioButton()
         Me.Panel23 = New System.Windows.Forms.Panel()
         Me.RadioButton33 = New System.Windows.Forms.RadioButton()
         Me.RadioButton34 = New System.Windows.Forms.RadioButton()
@@ -209,14 +211,17 @@ Partial Class Form87
         Me.RadioButton21 = New System.Windows.Forms.RadioButton()
         Me.RadioButton22 = New System.Windows.Forms.RadioButton()
         Me.Panel12 = New System.Windows.Forms.Panel()
-        Me.RadioButton12 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton59 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton60 = New System.Windows.Forms.RadioButton()
         Me.Panel18 = New System.Windows.Forms.Panel()
         Me.RadioButton23 = New System.Windows.Forms.RadioButton()
         Me.RadioButton24 = New System.Windows.Forms.RadioButton()
         Me.Panel11 = New System.Windows.Forms.Panel()
+        Me.RadioButton42 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton41 = New System.Windows.Forms.RadioButton()
         Me.Panel19 = New System.Windows.Forms.Panel()
         Me.RadioButton25 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton26 = New System.Windows.Forms.RadioButton()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.TextBox33 = New System.Windows.Forms.TextBox()
         Me.Label42 = New System.Windows.Forms.Label()
@@ -228,13 +233,11 @@ Partial Class Form87
         Me.Label45 = New System.Windows.Forms.Label()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.RadioButton11 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton12 = New System.Windows.Forms.RadioButton()
         Me.TextBox39 = New System.Windows.Forms.TextBox()
         Me.TextBox40 = New System.Windows.Forms.TextBox()
         Me.Label50 = New System.Windows.Forms.Label()
-        Me.RadioButton57 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton58 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton59 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton60 = New System.Windows.Forms.RadioButton()
         Me.TextBox51 = New System.Windows.Forms.TextBox()
         Me.Label63 = New System.Windows.Forms.Label()
         Me.TextBox52 = New System.Windows.Forms.TextBox()
@@ -247,7 +250,6 @@ Partial Class Form87
         Me.Label67 = New System.Windows.Forms.Label()
         Me.TextBox56 = New System.Windows.Forms.TextBox()
         Me.Label68 = New System.Windows.Forms.Label()
-        Me.RadioButton61 = New System.Windows.Forms.RadioButton()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.TextBox62 = New System.Windows.Forms.TextBox()
         Me.Label85 = New System.Windows.Forms.Label()
@@ -383,8 +385,6 @@ Partial Class Form87
         Me.Label37 = New System.Windows.Forms.Label()
         Me.TextBox32 = New System.Windows.Forms.TextBox()
         Me.Label39 = New System.Windows.Forms.Label()
-        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
-        Me.RadioButton26 = New System.Windows.Forms.RadioButton()
         Me.Panel20 = New System.Windows.Forms.Panel()
         Me.RadioButton27 = New System.Windows.Forms.RadioButton()
         Me.RadioButton28 = New System.Windows.Forms.RadioButton()
@@ -802,28 +802,28 @@ Partial Class Form87
         '
         'Panel5
         '
-        Me.Panel5.Controls.Add(Me.RadioButton42)
-        Me.Panel5.Controls.Add(Me.RadioButton41)
+        Me.Panel5.Controls.Add(Me.RadioButton1)
+        Me.Panel5.Controls.Add(Me.RadioButton2)
         Me.Panel5.Location = New System.Drawing.Point(8, 253)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 32)
         Me.Panel5.TabIndex = 37
         '
-        'RadioButton42
+        'RadioButton1
         '
-        Me.RadioButton42.Location = New System.Drawing.Point(6, 6)
-        Me.RadioButton42.Name = "RadioButton42"
-        Me.RadioButton42.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton42.TabIndex = 0
-        Me.RadioButton42.Text = "RadioButton42"
+        Me.RadioButton1.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton1.TabIndex = 0
+        Me.RadioButton1.Text = "RadioButton1"
         '
-        'RadioButton41
+        'RadioButton2
         '
-        Me.RadioButton41.Location = New System.Drawing.Point(152, 6)
-        Me.RadioButton41.Name = "RadioButton41"
-        Me.RadioButton41.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton41.TabIndex = 1
-        Me.RadioButton41.Text = "RadioButton41"
+        Me.RadioButton2.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton2.TabIndex = 1
+        Me.RadioButton2.Text = "RadioButton2"
         '
         'Label120
         '
@@ -859,10 +859,28 @@ Partial Class Form87
         '
         'Panel6
         '
+        Me.Panel6.Controls.Add(Me.RadioButton8)
+        Me.Panel6.Controls.Add(Me.RadioButton7)
         Me.Panel6.Location = New System.Drawing.Point(8, 291)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(200, 40)
+        Me.Panel6.Size = New System.Drawing.Size(298, 32)
         Me.Panel6.TabIndex = 42
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton8.TabIndex = 0
+        Me.RadioButton8.Text = "RadioButton8"
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton7.TabIndex = 1
+        Me.RadioButton7.Text = "RadioButton7"
         '
         'Panel10
         '
@@ -882,7 +900,7 @@ Partial Class Form87
         Me.Panel10.Controls.Add(Me.Label125)
         Me.Panel10.Controls.Add(Me.Label56)
         Me.Panel10.Controls.Add(Me.Label55)
-        Me.Panel10.Location = New System.Drawing.Point(8, 337)
+        Me.Panel10.Location = New System.Drawing.Point(8, 329)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(948, 84)
         Me.Panel10.TabIndex = 43
@@ -1012,7 +1030,7 @@ Partial Class Form87
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(8, 427)
+        Me.RadioButton5.Location = New System.Drawing.Point(8, 419)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 44
@@ -1020,7 +1038,7 @@ Partial Class Form87
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(154, 427)
+        Me.RadioButton6.Location = New System.Drawing.Point(154, 419)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 45
@@ -1034,10 +1052,12 @@ Partial Class Form87
         Me.Panel9.Controls.Add(Me.Label128)
         Me.Panel9.Controls.Add(Me.TextBox104)
         Me.Panel9.Controls.Add(Me.Label129)
+        Me.Panel9.Controls.Add(Me.RadioButton3)
+        Me.Panel9.Controls.Add(Me.RadioButton4)
         Me.Panel9.Controls.Add(Me.Label9)
-        Me.Panel9.Location = New System.Drawing.Point(300, 427)
+        Me.Panel9.Location = New System.Drawing.Point(300, 419)
         Me.Panel9.Name = "Panel9"
-        Me.Panel9.Size = New System.Drawing.Size(540, 58)
+        Me.Panel9.Size = New System.Drawing.Size(580, 84)
         Me.Panel9.TabIndex = 46
         '
         'TextBox91
@@ -1086,21 +1106,29 @@ Partial Class Form87
         Me.Label129.TabIndex = 5
         Me.Label129.Text = "Label129"
         '
-        'Label9
-        '
-        Me.Label9.Location = New System.Drawing.Point(288, 32)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 6
-        Me.Label9.Text = "Label9"
-        '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(8, 491)
+        Me.RadioButton3.Location = New System.Drawing.Point(288, 32)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 47
+        Me.RadioButton3.TabIndex = 6
         Me.RadioButton3.Text = "RadioButton3"
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.Location = New System.Drawing.Point(434, 32)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton4.TabIndex = 7
+        Me.RadioButton4.Text = "RadioButton4"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(6, 58)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(120, 20)
+        Me.Label9.TabIndex = 8
+        Me.Label9.Text = "Label9"
         '
         'Panel8
         '
@@ -1111,17 +1139,15 @@ Partial Class Form87
         Me.Panel8.Controls.Add(Me.TextBox80)
         Me.Panel8.Controls.Add(Me.TextBox81)
         Me.Panel8.Controls.Add(Me.Label110)
-        Me.Panel8.Controls.Add(Me.RadioButton4)
-        Me.Panel8.Controls.Add(Me.RadioButton11)
         Me.Panel8.Controls.Add(Me.RadioButton9)
         Me.Panel8.Controls.Add(Me.RadioButton10)
         Me.Panel8.Controls.Add(Me.Label51)
         Me.Panel8.Controls.Add(Me.Label53)
         Me.Panel8.Controls.Add(Me.Label54)
-        Me.Panel8.Location = New System.Drawing.Point(8, 517)
+        Me.Panel8.Location = New System.Drawing.Point(8, 509)
         Me.Panel8.Name = "Panel8"
-        Me.Panel8.Size = New System.Drawing.Size(882, 84)
-        Me.Panel8.TabIndex = 48
+        Me.Panel8.Size = New System.Drawing.Size(590, 84)
+        Me.Panel8.TabIndex = 47
         '
         'TextBox16
         '
@@ -1155,614 +1181,637 @@ Partial Class Form87
         '
         'TextBox80
         '
-        Me.TextBox80.Location = New System.Drawing.Point(570, 6)
+        Me.TextBox80.Location = New System.Drawing.Point(6, 32)
         Me.TextBox80.Name = "TextBox80"
         Me.TextBox80.Size = New System.Drawing.Size(150, 20)
         Me.TextBox80.TabIndex = 4
         '
         'TextBox81
         '
-        Me.TextBox81.Location = New System.Drawing.Point(726, 6)
+        Me.TextBox81.Location = New System.Drawing.Point(162, 32)
         Me.TextBox81.Name = "TextBox81"
         Me.TextBox81.Size = New System.Drawing.Size(150, 20)
         Me.TextBox81.TabIndex = 5
         '
         'Label110
         '
-        Me.Label110.Location = New System.Drawing.Point(6, 32)
+        Me.Label110.Location = New System.Drawing.Point(318, 32)
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
         Me.Label110.TabIndex = 6
         Me.Label110.Text = "Label110"
         '
-        'RadioButton4
-        '
-        Me.RadioButton4.Location = New System.Drawing.Point(132, 32)
-        Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 7
-        Me.RadioButton4.Text = "RadioButton4"
-        '
-        'RadioButton11
-        '
-        Me.RadioButton11.Location = New System.Drawing.Point(278, 32)
-        Me.RadioButton11.Name = "RadioButton11"
-        Me.RadioButton11.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton11.TabIndex = 8
-        Me.RadioButton11.Text = "RadioButton11"
-        '
         'RadioButton9
         '
-        Me.RadioButton9.Location = New System.Drawing.Point(424, 32)
+        Me.RadioButton9.Location = New System.Drawing.Point(444, 32)
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton9.TabIndex = 9
+        Me.RadioButton9.TabIndex = 7
         Me.RadioButton9.Text = "RadioButton9"
         '
         'RadioButton10
         '
-        Me.RadioButton10.Location = New System.Drawing.Point(570, 32)
+        Me.RadioButton10.Location = New System.Drawing.Point(6, 58)
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton10.TabIndex = 10
+        Me.RadioButton10.TabIndex = 8
         Me.RadioButton10.Text = "RadioButton10"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(716, 32)
+        Me.Label51.Location = New System.Drawing.Point(152, 58)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 11
+        Me.Label51.TabIndex = 9
         Me.Label51.Text = "Label51"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(6, 58)
+        Me.Label53.Location = New System.Drawing.Point(278, 58)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 12
+        Me.Label53.TabIndex = 10
         Me.Label53.Text = "Label53"
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(132, 58)
+        Me.Label54.Location = New System.Drawing.Point(404, 58)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 13
+        Me.Label54.TabIndex = 11
         Me.Label54.Text = "Label54"
-        '
-        'RadioButton1
-        '
-        Me.RadioButton1.Location = New System.Drawing.Point(8, 607)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton1.TabIndex = 49
-        Me.RadioButton1.Text = "RadioButton1"
-        '
-        'RadioButton2
-        '
-        Me.RadioButton2.Location = New System.Drawing.Point(154, 607)
-        Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton2.TabIndex = 50
-        Me.RadioButton2.Text = "RadioButton2"
         '
         'Panel7
         '
-        Me.Panel7.Location = New System.Drawing.Point(300, 607)
+        Me.Panel7.Controls.Add(Me.RadioButton57)
+        Me.Panel7.Controls.Add(Me.RadioButton58)
+        Me.Panel7.Controls.Add(Me.RadioButton61)
+        Me.Panel7.Location = New System.Drawing.Point(604, 509)
         Me.Panel7.Name = "Panel7"
-        Me.Panel7.Size = New System.Drawing.Size(200, 40)
-        Me.Panel7.TabIndex = 51
-        '
-        'Panel23
-        '
-        Me.Panel23.Location = New System.Drawing.Point(506, 607)
-        Me.Panel23.Name = "Panel23"
-        Me.Panel23.Size = New System.Drawing.Size(200, 40)
-        Me.Panel23.TabIndex = 52
-        '
-        'RadioButton33
-        '
-        Me.RadioButton33.Location = New System.Drawing.Point(712, 607)
-        Me.RadioButton33.Name = "RadioButton33"
-        Me.RadioButton33.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton33.TabIndex = 53
-        Me.RadioButton33.Text = "RadioButton33"
-        '
-        'RadioButton34
-        '
-        Me.RadioButton34.Location = New System.Drawing.Point(8, 653)
-        Me.RadioButton34.Name = "RadioButton34"
-        Me.RadioButton34.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton34.TabIndex = 54
-        Me.RadioButton34.Text = "RadioButton34"
-        '
-        'Panel15
-        '
-        Me.Panel15.Location = New System.Drawing.Point(154, 653)
-        Me.Panel15.Name = "Panel15"
-        Me.Panel15.Size = New System.Drawing.Size(200, 40)
-        Me.Panel15.TabIndex = 55
-        '
-        'RadioButton17
-        '
-        Me.RadioButton17.Location = New System.Drawing.Point(360, 653)
-        Me.RadioButton17.Name = "RadioButton17"
-        Me.RadioButton17.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton17.TabIndex = 56
-        Me.RadioButton17.Text = "RadioButton17"
-        '
-        'RadioButton18
-        '
-        Me.RadioButton18.Location = New System.Drawing.Point(506, 653)
-        Me.RadioButton18.Name = "RadioButton18"
-        Me.RadioButton18.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton18.TabIndex = 57
-        Me.RadioButton18.Text = "RadioButton18"
-        '
-        'Panel24
-        '
-        Me.Panel24.Location = New System.Drawing.Point(652, 653)
-        Me.Panel24.Name = "Panel24"
-        Me.Panel24.Size = New System.Drawing.Size(200, 40)
-        Me.Panel24.TabIndex = 58
-        '
-        'RadioButton35
-        '
-        Me.RadioButton35.Location = New System.Drawing.Point(8, 699)
-        Me.RadioButton35.Name = "RadioButton35"
-        Me.RadioButton35.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton35.TabIndex = 59
-        Me.RadioButton35.Text = "RadioButton35"
-        '
-        'RadioButton36
-        '
-        Me.RadioButton36.Location = New System.Drawing.Point(154, 699)
-        Me.RadioButton36.Name = "RadioButton36"
-        Me.RadioButton36.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton36.TabIndex = 60
-        Me.RadioButton36.Text = "RadioButton36"
-        '
-        'Panel14
-        '
-        Me.Panel14.Location = New System.Drawing.Point(300, 699)
-        Me.Panel14.Name = "Panel14"
-        Me.Panel14.Size = New System.Drawing.Size(200, 40)
-        Me.Panel14.TabIndex = 61
-        '
-        'RadioButton15
-        '
-        Me.RadioButton15.Location = New System.Drawing.Point(506, 699)
-        Me.RadioButton15.Name = "RadioButton15"
-        Me.RadioButton15.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton15.TabIndex = 62
-        Me.RadioButton15.Text = "RadioButton15"
-        '
-        'RadioButton16
-        '
-        Me.RadioButton16.Location = New System.Drawing.Point(652, 699)
-        Me.RadioButton16.Name = "RadioButton16"
-        Me.RadioButton16.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton16.TabIndex = 63
-        Me.RadioButton16.Text = "RadioButton16"
-        '
-        'Panel25
-        '
-        Me.Panel25.Location = New System.Drawing.Point(8, 745)
-        Me.Panel25.Name = "Panel25"
-        Me.Panel25.Size = New System.Drawing.Size(200, 40)
-        Me.Panel25.TabIndex = 64
-        '
-        'RadioButton37
-        '
-        Me.RadioButton37.Location = New System.Drawing.Point(214, 745)
-        Me.RadioButton37.Name = "RadioButton37"
-        Me.RadioButton37.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton37.TabIndex = 65
-        Me.RadioButton37.Text = "RadioButton37"
-        '
-        'RadioButton38
-        '
-        Me.RadioButton38.Location = New System.Drawing.Point(360, 745)
-        Me.RadioButton38.Name = "RadioButton38"
-        Me.RadioButton38.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton38.TabIndex = 66
-        Me.RadioButton38.Text = "RadioButton38"
-        '
-        'Panel16
-        '
-        Me.Panel16.Location = New System.Drawing.Point(506, 745)
-        Me.Panel16.Name = "Panel16"
-        Me.Panel16.Size = New System.Drawing.Size(200, 40)
-        Me.Panel16.TabIndex = 67
-        '
-        'RadioButton19
-        '
-        Me.RadioButton19.Location = New System.Drawing.Point(712, 745)
-        Me.RadioButton19.Name = "RadioButton19"
-        Me.RadioButton19.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton19.TabIndex = 68
-        Me.RadioButton19.Text = "RadioButton19"
-        '
-        'RadioButton20
-        '
-        Me.RadioButton20.Location = New System.Drawing.Point(8, 791)
-        Me.RadioButton20.Name = "RadioButton20"
-        Me.RadioButton20.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton20.TabIndex = 69
-        Me.RadioButton20.Text = "RadioButton20"
-        '
-        'Panel26
-        '
-        Me.Panel26.Location = New System.Drawing.Point(154, 791)
-        Me.Panel26.Name = "Panel26"
-        Me.Panel26.Size = New System.Drawing.Size(200, 40)
-        Me.Panel26.TabIndex = 70
-        '
-        'RadioButton39
-        '
-        Me.RadioButton39.Location = New System.Drawing.Point(360, 791)
-        Me.RadioButton39.Name = "RadioButton39"
-        Me.RadioButton39.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton39.TabIndex = 71
-        Me.RadioButton39.Text = "RadioButton39"
-        '
-        'RadioButton40
-        '
-        Me.RadioButton40.Location = New System.Drawing.Point(506, 791)
-        Me.RadioButton40.Name = "RadioButton40"
-        Me.RadioButton40.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton40.TabIndex = 72
-        Me.RadioButton40.Text = "RadioButton40"
-        '
-        'Panel13
-        '
-        Me.Panel13.Location = New System.Drawing.Point(652, 791)
-        Me.Panel13.Name = "Panel13"
-        Me.Panel13.Size = New System.Drawing.Size(200, 40)
-        Me.Panel13.TabIndex = 73
-        '
-        'RadioButton13
-        '
-        Me.RadioButton13.Location = New System.Drawing.Point(8, 837)
-        Me.RadioButton13.Name = "RadioButton13"
-        Me.RadioButton13.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton13.TabIndex = 74
-        Me.RadioButton13.Text = "RadioButton13"
-        '
-        'RadioButton14
-        '
-        Me.RadioButton14.Location = New System.Drawing.Point(154, 837)
-        Me.RadioButton14.Name = "RadioButton14"
-        Me.RadioButton14.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton14.TabIndex = 75
-        Me.RadioButton14.Text = "RadioButton14"
-        '
-        'Panel17
-        '
-        Me.Panel17.Location = New System.Drawing.Point(300, 837)
-        Me.Panel17.Name = "Panel17"
-        Me.Panel17.Size = New System.Drawing.Size(200, 40)
-        Me.Panel17.TabIndex = 76
-        '
-        'RadioButton21
-        '
-        Me.RadioButton21.Location = New System.Drawing.Point(506, 837)
-        Me.RadioButton21.Name = "RadioButton21"
-        Me.RadioButton21.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton21.TabIndex = 77
-        Me.RadioButton21.Text = "RadioButton21"
-        '
-        'RadioButton22
-        '
-        Me.RadioButton22.Location = New System.Drawing.Point(652, 837)
-        Me.RadioButton22.Name = "RadioButton22"
-        Me.RadioButton22.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton22.TabIndex = 78
-        Me.RadioButton22.Text = "RadioButton22"
-        '
-        'Panel12
-        '
-        Me.Panel12.Location = New System.Drawing.Point(8, 883)
-        Me.Panel12.Name = "Panel12"
-        Me.Panel12.Size = New System.Drawing.Size(200, 40)
-        Me.Panel12.TabIndex = 79
-        '
-        'RadioButton12
-        '
-        Me.RadioButton12.Location = New System.Drawing.Point(214, 883)
-        Me.RadioButton12.Name = "RadioButton12"
-        Me.RadioButton12.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton12.TabIndex = 80
-        Me.RadioButton12.Text = "RadioButton12"
-        '
-        'Panel18
-        '
-        Me.Panel18.Location = New System.Drawing.Point(360, 883)
-        Me.Panel18.Name = "Panel18"
-        Me.Panel18.Size = New System.Drawing.Size(200, 40)
-        Me.Panel18.TabIndex = 81
-        '
-        'RadioButton23
-        '
-        Me.RadioButton23.Location = New System.Drawing.Point(566, 883)
-        Me.RadioButton23.Name = "RadioButton23"
-        Me.RadioButton23.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton23.TabIndex = 82
-        Me.RadioButton23.Text = "RadioButton23"
-        '
-        'RadioButton24
-        '
-        Me.RadioButton24.Location = New System.Drawing.Point(712, 883)
-        Me.RadioButton24.Name = "RadioButton24"
-        Me.RadioButton24.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton24.TabIndex = 83
-        Me.RadioButton24.Text = "RadioButton24"
-        '
-        'Panel11
-        '
-        Me.Panel11.Location = New System.Drawing.Point(8, 929)
-        Me.Panel11.Name = "Panel11"
-        Me.Panel11.Size = New System.Drawing.Size(200, 40)
-        Me.Panel11.TabIndex = 84
-        '
-        'Panel19
-        '
-        Me.Panel19.Location = New System.Drawing.Point(214, 929)
-        Me.Panel19.Name = "Panel19"
-        Me.Panel19.Size = New System.Drawing.Size(200, 40)
-        Me.Panel19.TabIndex = 85
-        '
-        'RadioButton25
-        '
-        Me.RadioButton25.Location = New System.Drawing.Point(420, 929)
-        Me.RadioButton25.Name = "RadioButton25"
-        Me.RadioButton25.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton25.TabIndex = 86
-        Me.RadioButton25.Text = "RadioButton25"
-        '
-        'RadioButton8
-        '
-        Me.RadioButton8.Location = New System.Drawing.Point(566, 929)
-        Me.RadioButton8.Name = "RadioButton8"
-        Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton8.TabIndex = 87
-        Me.RadioButton8.Text = "RadioButton8"
-        '
-        'Label40
-        '
-        Me.Label40.Location = New System.Drawing.Point(712, 929)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 88
-        Me.Label40.Text = "Label40"
-        '
-        'TextBox33
-        '
-        Me.TextBox33.Location = New System.Drawing.Point(8, 975)
-        Me.TextBox33.Name = "TextBox33"
-        Me.TextBox33.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox33.TabIndex = 89
-        '
-        'Label42
-        '
-        Me.Label42.Location = New System.Drawing.Point(164, 975)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 90
-        Me.Label42.Text = "Label42"
-        '
-        'TextBox34
-        '
-        Me.TextBox34.Location = New System.Drawing.Point(290, 975)
-        Me.TextBox34.Name = "TextBox34"
-        Me.TextBox34.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox34.TabIndex = 91
-        '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(446, 975)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 92
-        Me.Label43.Text = "Label43"
-        '
-        'TextBox35
-        '
-        Me.TextBox35.Location = New System.Drawing.Point(572, 975)
-        Me.TextBox35.Name = "TextBox35"
-        Me.TextBox35.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox35.TabIndex = 93
-        '
-        'Label44
-        '
-        Me.Label44.Location = New System.Drawing.Point(728, 975)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 94
-        Me.Label44.Text = "Label44"
-        '
-        'TextBox36
-        '
-        Me.TextBox36.Location = New System.Drawing.Point(8, 1001)
-        Me.TextBox36.Name = "TextBox36"
-        Me.TextBox36.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox36.TabIndex = 95
-        '
-        'Label45
-        '
-        Me.Label45.Location = New System.Drawing.Point(164, 1001)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 96
-        Me.Label45.Text = "Label45"
-        '
-        'Label41
-        '
-        Me.Label41.Location = New System.Drawing.Point(290, 1001)
-        Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 97
-        Me.Label41.Text = "Label41"
-        '
-        'Panel2
-        '
-        Me.Panel2.Location = New System.Drawing.Point(416, 1001)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(200, 40)
-        Me.Panel2.TabIndex = 98
-        '
-        'TextBox39
-        '
-        Me.TextBox39.Location = New System.Drawing.Point(622, 1001)
-        Me.TextBox39.Name = "TextBox39"
-        Me.TextBox39.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox39.TabIndex = 99
-        '
-        'TextBox40
-        '
-        Me.TextBox40.Location = New System.Drawing.Point(778, 1001)
-        Me.TextBox40.Name = "TextBox40"
-        Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 100
-        '
-        'Label50
-        '
-        Me.Label50.Location = New System.Drawing.Point(8, 1047)
-        Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 101
-        Me.Label50.Text = "Label50"
+        Me.Panel7.Size = New System.Drawing.Size(298, 58)
+        Me.Panel7.TabIndex = 48
         '
         'RadioButton57
         '
-        Me.RadioButton57.Location = New System.Drawing.Point(134, 1047)
+        Me.RadioButton57.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton57.Name = "RadioButton57"
         Me.RadioButton57.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton57.TabIndex = 102
+        Me.RadioButton57.TabIndex = 0
         Me.RadioButton57.Text = "RadioButton57"
         '
         'RadioButton58
         '
-        Me.RadioButton58.Location = New System.Drawing.Point(280, 1047)
+        Me.RadioButton58.Location = New System.Drawing.Point(152, 6)
         Me.RadioButton58.Name = "RadioButton58"
         Me.RadioButton58.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton58.TabIndex = 103
+        Me.RadioButton58.TabIndex = 1
         Me.RadioButton58.Text = "RadioButton58"
+        '
+        'RadioButton61
+        '
+        Me.RadioButton61.Location = New System.Drawing.Point(6, 32)
+        Me.RadioButton61.Name = "RadioButton61"
+        Me.RadioButton61.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton61.TabIndex = 2
+        Me.RadioButton61.Text = "RadioButton61"
+        '
+        'Panel23
+        '
+        Me.Panel23.Controls.Add(Me.RadioButton33)
+        Me.Panel23.Controls.Add(Me.RadioButton34)
+        Me.Panel23.Location = New System.Drawing.Point(8, 599)
+        Me.Panel23.Name = "Panel23"
+        Me.Panel23.Size = New System.Drawing.Size(298, 32)
+        Me.Panel23.TabIndex = 49
+        '
+        'RadioButton33
+        '
+        Me.RadioButton33.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton33.Name = "RadioButton33"
+        Me.RadioButton33.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton33.TabIndex = 0
+        Me.RadioButton33.Text = "RadioButton33"
+        '
+        'RadioButton34
+        '
+        Me.RadioButton34.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton34.Name = "RadioButton34"
+        Me.RadioButton34.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton34.TabIndex = 1
+        Me.RadioButton34.Text = "RadioButton34"
+        '
+        'Panel15
+        '
+        Me.Panel15.Controls.Add(Me.RadioButton17)
+        Me.Panel15.Controls.Add(Me.RadioButton18)
+        Me.Panel15.Location = New System.Drawing.Point(312, 599)
+        Me.Panel15.Name = "Panel15"
+        Me.Panel15.Size = New System.Drawing.Size(298, 32)
+        Me.Panel15.TabIndex = 50
+        '
+        'RadioButton17
+        '
+        Me.RadioButton17.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton17.Name = "RadioButton17"
+        Me.RadioButton17.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton17.TabIndex = 0
+        Me.RadioButton17.Text = "RadioButton17"
+        '
+        'RadioButton18
+        '
+        Me.RadioButton18.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton18.Name = "RadioButton18"
+        Me.RadioButton18.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton18.TabIndex = 1
+        Me.RadioButton18.Text = "RadioButton18"
+        '
+        'Panel24
+        '
+        Me.Panel24.Controls.Add(Me.RadioButton35)
+        Me.Panel24.Controls.Add(Me.RadioButton36)
+        Me.Panel24.Location = New System.Drawing.Point(616, 599)
+        Me.Panel24.Name = "Panel24"
+        Me.Panel24.Size = New System.Drawing.Size(298, 32)
+        Me.Panel24.TabIndex = 51
+        '
+        'RadioButton35
+        '
+        Me.RadioButton35.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton35.Name = "RadioButton35"
+        Me.RadioButton35.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton35.TabIndex = 0
+        Me.RadioButton35.Text = "RadioButton35"
+        '
+        'RadioButton36
+        '
+        Me.RadioButton36.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton36.Name = "RadioButton36"
+        Me.RadioButton36.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton36.TabIndex = 1
+        Me.RadioButton36.Text = "RadioButton36"
+        '
+        'Panel14
+        '
+        Me.Panel14.Controls.Add(Me.RadioButton15)
+        Me.Panel14.Controls.Add(Me.RadioButton16)
+        Me.Panel14.Location = New System.Drawing.Point(8, 637)
+        Me.Panel14.Name = "Panel14"
+        Me.Panel14.Size = New System.Drawing.Size(298, 32)
+        Me.Panel14.TabIndex = 52
+        '
+        'RadioButton15
+        '
+        Me.RadioButton15.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton15.Name = "RadioButton15"
+        Me.RadioButton15.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton15.TabIndex = 0
+        Me.RadioButton15.Text = "RadioButton15"
+        '
+        'RadioButton16
+        '
+        Me.RadioButton16.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton16.Name = "RadioButton16"
+        Me.RadioButton16.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton16.TabIndex = 1
+        Me.RadioButton16.Text = "RadioButton16"
+        '
+        'Panel25
+        '
+        Me.Panel25.Controls.Add(Me.RadioButton37)
+        Me.Panel25.Controls.Add(Me.RadioButton38)
+        Me.Panel25.Location = New System.Drawing.Point(312, 637)
+        Me.Panel25.Name = "Panel25"
+        Me.Panel25.Size = New System.Drawing.Size(298, 32)
+        Me.Panel25.TabIndex = 53
+        '
+        'RadioButton37
+        '
+        Me.RadioButton37.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton37.Name = "RadioButton37"
+        Me.RadioButton37.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton37.TabIndex = 0
+        Me.RadioButton37.Text = "RadioButton37"
+        '
+        'RadioButton38
+        '
+        Me.RadioButton38.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton38.Name = "RadioButton38"
+        Me.RadioButton38.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton38.TabIndex = 1
+        Me.RadioButton38.Text = "RadioButton38"
+        '
+        'Panel16
+        '
+        Me.Panel16.Controls.Add(Me.RadioButton19)
+        Me.Panel16.Controls.Add(Me.RadioButton20)
+        Me.Panel16.Location = New System.Drawing.Point(616, 637)
+        Me.Panel16.Name = "Panel16"
+        Me.Panel16.Size = New System.Drawing.Size(298, 32)
+        Me.Panel16.TabIndex = 54
+        '
+        'RadioButton19
+        '
+        Me.RadioButton19.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton19.Name = "RadioButton19"
+        Me.RadioButton19.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton19.TabIndex = 0
+        Me.RadioButton19.Text = "RadioButton19"
+        '
+        'RadioButton20
+        '
+        Me.RadioButton20.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton20.Name = "RadioButton20"
+        Me.RadioButton20.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton20.TabIndex = 1
+        Me.RadioButton20.Text = "RadioButton20"
+        '
+        'Panel26
+        '
+        Me.Panel26.Controls.Add(Me.RadioButton39)
+        Me.Panel26.Controls.Add(Me.RadioButton40)
+        Me.Panel26.Location = New System.Drawing.Point(8, 675)
+        Me.Panel26.Name = "Panel26"
+        Me.Panel26.Size = New System.Drawing.Size(298, 32)
+        Me.Panel26.TabIndex = 55
+        '
+        'RadioButton39
+        '
+        Me.RadioButton39.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton39.Name = "RadioButton39"
+        Me.RadioButton39.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton39.TabIndex = 0
+        Me.RadioButton39.Text = "RadioButton39"
+        '
+        'RadioButton40
+        '
+        Me.RadioButton40.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton40.Name = "RadioButton40"
+        Me.RadioButton40.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton40.TabIndex = 1
+        Me.RadioButton40.Text = "RadioButton40"
+        '
+        'Panel13
+        '
+        Me.Panel13.Controls.Add(Me.RadioButton13)
+        Me.Panel13.Controls.Add(Me.RadioButton14)
+        Me.Panel13.Location = New System.Drawing.Point(312, 675)
+        Me.Panel13.Name = "Panel13"
+        Me.Panel13.Size = New System.Drawing.Size(298, 32)
+        Me.Panel13.TabIndex = 56
+        '
+        'RadioButton13
+        '
+        Me.RadioButton13.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton13.Name = "RadioButton13"
+        Me.RadioButton13.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton13.TabIndex = 0
+        Me.RadioButton13.Text = "RadioButton13"
+        '
+        'RadioButton14
+        '
+        Me.RadioButton14.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton14.Name = "RadioButton14"
+        Me.RadioButton14.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton14.TabIndex = 1
+        Me.RadioButton14.Text = "RadioButton14"
+        '
+        'Panel17
+        '
+        Me.Panel17.Controls.Add(Me.RadioButton21)
+        Me.Panel17.Controls.Add(Me.RadioButton22)
+        Me.Panel17.Location = New System.Drawing.Point(616, 675)
+        Me.Panel17.Name = "Panel17"
+        Me.Panel17.Size = New System.Drawing.Size(298, 32)
+        Me.Panel17.TabIndex = 57
+        '
+        'RadioButton21
+        '
+        Me.RadioButton21.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton21.Name = "RadioButton21"
+        Me.RadioButton21.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton21.TabIndex = 0
+        Me.RadioButton21.Text = "RadioButton21"
+        '
+        'RadioButton22
+        '
+        Me.RadioButton22.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton22.Name = "RadioButton22"
+        Me.RadioButton22.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton22.TabIndex = 1
+        Me.RadioButton22.Text = "RadioButton22"
+        '
+        'Panel12
+        '
+        Me.Panel12.Controls.Add(Me.RadioButton59)
+        Me.Panel12.Controls.Add(Me.RadioButton60)
+        Me.Panel12.Location = New System.Drawing.Point(8, 713)
+        Me.Panel12.Name = "Panel12"
+        Me.Panel12.Size = New System.Drawing.Size(298, 32)
+        Me.Panel12.TabIndex = 58
         '
         'RadioButton59
         '
-        Me.RadioButton59.Location = New System.Drawing.Point(426, 1047)
+        Me.RadioButton59.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton59.Name = "RadioButton59"
         Me.RadioButton59.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton59.TabIndex = 104
+        Me.RadioButton59.TabIndex = 0
         Me.RadioButton59.Text = "RadioButton59"
         '
         'RadioButton60
         '
-        Me.RadioButton60.Location = New System.Drawing.Point(572, 1047)
+        Me.RadioButton60.Location = New System.Drawing.Point(152, 6)
         Me.RadioButton60.Name = "RadioButton60"
         Me.RadioButton60.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton60.TabIndex = 105
+        Me.RadioButton60.TabIndex = 1
         Me.RadioButton60.Text = "RadioButton60"
+        '
+        'Panel18
+        '
+        Me.Panel18.Controls.Add(Me.RadioButton23)
+        Me.Panel18.Controls.Add(Me.RadioButton24)
+        Me.Panel18.Location = New System.Drawing.Point(312, 713)
+        Me.Panel18.Name = "Panel18"
+        Me.Panel18.Size = New System.Drawing.Size(298, 32)
+        Me.Panel18.TabIndex = 59
+        '
+        'RadioButton23
+        '
+        Me.RadioButton23.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton23.Name = "RadioButton23"
+        Me.RadioButton23.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton23.TabIndex = 0
+        Me.RadioButton23.Text = "RadioButton23"
+        '
+        'RadioButton24
+        '
+        Me.RadioButton24.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton24.Name = "RadioButton24"
+        Me.RadioButton24.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton24.TabIndex = 1
+        Me.RadioButton24.Text = "RadioButton24"
+        '
+        'Panel11
+        '
+        Me.Panel11.Controls.Add(Me.RadioButton42)
+        Me.Panel11.Controls.Add(Me.RadioButton41)
+        Me.Panel11.Location = New System.Drawing.Point(616, 713)
+        Me.Panel11.Name = "Panel11"
+        Me.Panel11.Size = New System.Drawing.Size(298, 32)
+        Me.Panel11.TabIndex = 60
+        '
+        'RadioButton42
+        '
+        Me.RadioButton42.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton42.Name = "RadioButton42"
+        Me.RadioButton42.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton42.TabIndex = 0
+        Me.RadioButton42.Text = "RadioButton42"
+        '
+        'RadioButton41
+        '
+        Me.RadioButton41.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton41.Name = "RadioButton41"
+        Me.RadioButton41.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton41.TabIndex = 1
+        Me.RadioButton41.Text = "RadioButton41"
+        '
+        'Panel19
+        '
+        Me.Panel19.Controls.Add(Me.RadioButton25)
+        Me.Panel19.Controls.Add(Me.RadioButton26)
+        Me.Panel19.Location = New System.Drawing.Point(8, 751)
+        Me.Panel19.Name = "Panel19"
+        Me.Panel19.Size = New System.Drawing.Size(298, 32)
+        Me.Panel19.TabIndex = 61
+        '
+        'RadioButton25
+        '
+        Me.RadioButton25.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton25.Name = "RadioButton25"
+        Me.RadioButton25.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton25.TabIndex = 0
+        Me.RadioButton25.Text = "RadioButton25"
+        '
+        'RadioButton26
+        '
+        Me.RadioButton26.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton26.Name = "RadioButton26"
+        Me.RadioButton26.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton26.TabIndex = 1
+        Me.RadioButton26.Text = "RadioButton26"
+        '
+        'Label40
+        '
+        Me.Label40.Location = New System.Drawing.Point(312, 751)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(120, 20)
+        Me.Label40.TabIndex = 62
+        Me.Label40.Text = "Label40"
+        '
+        'TextBox33
+        '
+        Me.TextBox33.Location = New System.Drawing.Point(438, 751)
+        Me.TextBox33.Name = "TextBox33"
+        Me.TextBox33.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox33.TabIndex = 63
+        '
+        'Label42
+        '
+        Me.Label42.Location = New System.Drawing.Point(594, 751)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(120, 20)
+        Me.Label42.TabIndex = 64
+        Me.Label42.Text = "Label42"
+        '
+        'TextBox34
+        '
+        Me.TextBox34.Location = New System.Drawing.Point(720, 751)
+        Me.TextBox34.Name = "TextBox34"
+        Me.TextBox34.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox34.TabIndex = 65
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(8, 789)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 66
+        Me.Label43.Text = "Label43"
+        '
+        'TextBox35
+        '
+        Me.TextBox35.Location = New System.Drawing.Point(134, 789)
+        Me.TextBox35.Name = "TextBox35"
+        Me.TextBox35.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox35.TabIndex = 67
+        '
+        'Label44
+        '
+        Me.Label44.Location = New System.Drawing.Point(290, 789)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(120, 20)
+        Me.Label44.TabIndex = 68
+        Me.Label44.Text = "Label44"
+        '
+        'TextBox36
+        '
+        Me.TextBox36.Location = New System.Drawing.Point(416, 789)
+        Me.TextBox36.Name = "TextBox36"
+        Me.TextBox36.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox36.TabIndex = 69
+        '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(572, 789)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(120, 20)
+        Me.Label45.TabIndex = 70
+        Me.Label45.Text = "Label45"
+        '
+        'Label41
+        '
+        Me.Label41.Location = New System.Drawing.Point(698, 789)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(120, 20)
+        Me.Label41.TabIndex = 71
+        Me.Label41.Text = "Label41"
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.RadioButton11)
+        Me.Panel2.Controls.Add(Me.RadioButton12)
+        Me.Panel2.Location = New System.Drawing.Point(8, 815)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(298, 32)
+        Me.Panel2.TabIndex = 72
+        '
+        'RadioButton11
+        '
+        Me.RadioButton11.Location = New System.Drawing.Point(6, 6)
+        Me.RadioButton11.Name = "RadioButton11"
+        Me.RadioButton11.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton11.TabIndex = 0
+        Me.RadioButton11.Text = "RadioButton11"
+        '
+        'RadioButton12
+        '
+        Me.RadioButton12.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton12.Name = "RadioButton12"
+        Me.RadioButton12.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton12.TabIndex = 1
+        Me.RadioButton12.Text = "RadioButton12"
+        '
+        'TextBox39
+        '
+        Me.TextBox39.Location = New System.Drawing.Point(312, 815)
+        Me.TextBox39.Name = "TextBox39"
+        Me.TextBox39.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox39.TabIndex = 73
+        '
+        'TextBox40
+        '
+        Me.TextBox40.Location = New System.Drawing.Point(468, 815)
+        Me.TextBox40.Name = "TextBox40"
+        Me.TextBox40.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox40.TabIndex = 74
+        '
+        'Label50
+        '
+        Me.Label50.Location = New System.Drawing.Point(624, 815)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(120, 20)
+        Me.Label50.TabIndex = 75
+        Me.Label50.Text = "Label50"
         '
         'TextBox51
         '
-        Me.TextBox51.Location = New System.Drawing.Point(718, 1047)
+        Me.TextBox51.Location = New System.Drawing.Point(750, 815)
         Me.TextBox51.Name = "TextBox51"
         Me.TextBox51.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox51.TabIndex = 106
+        Me.TextBox51.TabIndex = 76
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(8, 1073)
+        Me.Label63.Location = New System.Drawing.Point(8, 853)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 107
+        Me.Label63.TabIndex = 77
         Me.Label63.Text = "Label63"
         '
         'TextBox52
         '
-        Me.TextBox52.Location = New System.Drawing.Point(134, 1073)
+        Me.TextBox52.Location = New System.Drawing.Point(134, 853)
         Me.TextBox52.Name = "TextBox52"
         Me.TextBox52.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox52.TabIndex = 108
+        Me.TextBox52.TabIndex = 78
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(290, 1073)
+        Me.Label64.Location = New System.Drawing.Point(290, 853)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 109
+        Me.Label64.TabIndex = 79
         Me.Label64.Text = "Label64"
         '
         'TextBox53
         '
-        Me.TextBox53.Location = New System.Drawing.Point(416, 1073)
+        Me.TextBox53.Location = New System.Drawing.Point(416, 853)
         Me.TextBox53.Name = "TextBox53"
         Me.TextBox53.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox53.TabIndex = 110
+        Me.TextBox53.TabIndex = 80
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(572, 1073)
+        Me.Label65.Location = New System.Drawing.Point(572, 853)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 111
+        Me.Label65.TabIndex = 81
         Me.Label65.Text = "Label65"
         '
         'TextBox54
         '
-        Me.TextBox54.Location = New System.Drawing.Point(698, 1073)
+        Me.TextBox54.Location = New System.Drawing.Point(698, 853)
         Me.TextBox54.Name = "TextBox54"
         Me.TextBox54.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox54.TabIndex = 112
+        Me.TextBox54.TabIndex = 82
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(854, 1073)
+        Me.Label66.Location = New System.Drawing.Point(854, 853)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 113
+        Me.Label66.TabIndex = 83
         Me.Label66.Text = "Label66"
         '
         'TextBox55
         '
-        Me.TextBox55.Location = New System.Drawing.Point(8, 1099)
+        Me.TextBox55.Location = New System.Drawing.Point(8, 879)
         Me.TextBox55.Name = "TextBox55"
         Me.TextBox55.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox55.TabIndex = 114
+        Me.TextBox55.TabIndex = 84
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(164, 1099)
+        Me.Label67.Location = New System.Drawing.Point(164, 879)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 115
+        Me.Label67.TabIndex = 85
         Me.Label67.Text = "Label67"
         '
         'TextBox56
         '
-        Me.TextBox56.Location = New System.Drawing.Point(290, 1099)
+        Me.TextBox56.Location = New System.Drawing.Point(290, 879)
         Me.TextBox56.Name = "TextBox56"
         Me.TextBox56.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox56.TabIndex = 116
+        Me.TextBox56.TabIndex = 86
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(446, 1099)
+        Me.Label68.Location = New System.Drawing.Point(446, 879)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 117
+        Me.Label68.TabIndex = 87
         Me.Label68.Text = "Label68"
-        '
-        'RadioButton61
-        '
-        Me.RadioButton61.Location = New System.Drawing.Point(572, 1099)
-        Me.RadioButton61.Name = "RadioButton61"
-        Me.RadioButton61.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton61.TabIndex = 118
-        Me.RadioButton61.Text = "RadioButton61"
         '
         'Panel3
         '
@@ -1833,10 +1882,10 @@ Partial Class Form87
         Me.Panel3.Controls.Add(Me.TextBox2)
         Me.Panel3.Controls.Add(Me.TextBox4)
         Me.Panel3.Controls.Add(Me.TextBox3)
-        Me.Panel3.Location = New System.Drawing.Point(8, 1125)
+        Me.Panel3.Location = New System.Drawing.Point(8, 905)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(948, 292)
-        Me.Panel3.TabIndex = 119
+        Me.Panel3.TabIndex = 88
         '
         'TextBox62
         '
@@ -2345,44 +2394,44 @@ Partial Class Form87
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(8, 1423)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 1203)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 120
+        Me.ComboBox1.TabIndex = 89
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(164, 1423)
+        Me.Label1.Location = New System.Drawing.Point(164, 1203)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 121
+        Me.Label1.TabIndex = 90
         Me.Label1.Text = "Label1"
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(290, 1423)
+        Me.Label2.Location = New System.Drawing.Point(290, 1203)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 122
+        Me.Label2.TabIndex = 91
         Me.Label2.Text = "Label2"
         '
         'ComboBox2
         '
         Me.ComboBox2.Items.AddRange(New Object() {"عرض الكل"})
-        Me.ComboBox2.Location = New System.Drawing.Point(416, 1423)
+        Me.ComboBox2.Location = New System.Drawing.Point(416, 1203)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 123
+        Me.ComboBox2.TabIndex = 92
         '
         'ListView1
         '
         Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader1, Me.ColumnHeader2})
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(8, 1450)
+        Me.ListView1.Location = New System.Drawing.Point(8, 1230)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.Size = New System.Drawing.Size(450, 150)
-        Me.ListView1.TabIndex = 124
+        Me.ListView1.TabIndex = 93
         '
         'ColumnHeader3
         '
@@ -2413,10 +2462,10 @@ Partial Class Form87
         Me.TabControl1.Controls.Add(Me.TabPage5)
         Me.TabControl1.Controls.Add(Me.TabPage6)
         Me.TabControl1.Controls.Add(Me.TabPage7)
-        Me.TabControl1.Location = New System.Drawing.Point(8, 1606)
+        Me.TabControl1.Location = New System.Drawing.Point(8, 1386)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.Size = New System.Drawing.Size(962, 70)
-        Me.TabControl1.TabIndex = 125
+        Me.TabControl1.TabIndex = 94
         '
         'TabPage1
         '
@@ -2490,458 +2539,448 @@ Partial Class Form87
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 1682)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 1462)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 126
+        Me.TextBox1.TabIndex = 95
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(164, 1682)
+        Me.Label5.Location = New System.Drawing.Point(164, 1462)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 127
+        Me.Label5.TabIndex = 96
         Me.Label5.Text = "Label5"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(290, 1682)
+        Me.Label3.Location = New System.Drawing.Point(290, 1462)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 128
+        Me.Label3.TabIndex = 97
         Me.Label3.Text = "Label3"
         '
         'ComboBox3
         '
         Me.ComboBox3.Items.AddRange(New Object() {"جديد"})
-        Me.ComboBox3.Location = New System.Drawing.Point(416, 1682)
+        Me.ComboBox3.Location = New System.Drawing.Point(416, 1462)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 129
+        Me.ComboBox3.TabIndex = 98
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(572, 1682)
+        Me.Label4.Location = New System.Drawing.Point(572, 1462)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 130
+        Me.Label4.TabIndex = 99
         Me.Label4.Text = "Label4"
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(698, 1682)
+        Me.ComboBox4.Location = New System.Drawing.Point(698, 1462)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox4.TabIndex = 131
+        Me.ComboBox4.TabIndex = 100
         '
         'PictureBox11
         '
-        Me.PictureBox11.Location = New System.Drawing.Point(854, 1682)
+        Me.PictureBox11.Location = New System.Drawing.Point(854, 1462)
         Me.PictureBox11.Name = "PictureBox11"
         Me.PictureBox11.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox11.TabIndex = 132
+        Me.PictureBox11.TabIndex = 101
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(8, 1768)
+        Me.PictureBox7.Location = New System.Drawing.Point(8, 1548)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 133
+        Me.PictureBox7.TabIndex = 102
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(114, 1768)
+        Me.PictureBox8.Location = New System.Drawing.Point(114, 1548)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 134
+        Me.PictureBox8.TabIndex = 103
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(220, 1768)
+        Me.PictureBox9.Location = New System.Drawing.Point(220, 1548)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 135
+        Me.PictureBox9.TabIndex = 104
         '
         'PictureBox10
         '
-        Me.PictureBox10.Location = New System.Drawing.Point(326, 1768)
+        Me.PictureBox10.Location = New System.Drawing.Point(326, 1548)
         Me.PictureBox10.Name = "PictureBox10"
         Me.PictureBox10.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox10.TabIndex = 136
+        Me.PictureBox10.TabIndex = 105
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(432, 1768)
+        Me.PictureBox5.Location = New System.Drawing.Point(432, 1548)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox5.TabIndex = 137
+        Me.PictureBox5.TabIndex = 106
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(538, 1768)
+        Me.PictureBox4.Location = New System.Drawing.Point(538, 1548)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox4.TabIndex = 138
+        Me.PictureBox4.TabIndex = 107
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(644, 1768)
+        Me.PictureBox3.Location = New System.Drawing.Point(644, 1548)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox3.TabIndex = 139
+        Me.PictureBox3.TabIndex = 108
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(750, 1768)
+        Me.PictureBox2.Location = New System.Drawing.Point(750, 1548)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 140
+        Me.PictureBox2.TabIndex = 109
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(856, 1768)
+        Me.PictureBox1.Location = New System.Drawing.Point(856, 1548)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 141
+        Me.PictureBox1.TabIndex = 110
         '
         'Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(8, 1854)
+        Me.Panel1.Location = New System.Drawing.Point(8, 1634)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 142
+        Me.Panel1.TabIndex = 111
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(214, 1854)
+        Me.TextBox17.Location = New System.Drawing.Point(214, 1634)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox17.TabIndex = 143
+        Me.TextBox17.TabIndex = 112
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(370, 1854)
+        Me.Label23.Location = New System.Drawing.Point(370, 1634)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 144
+        Me.Label23.TabIndex = 113
         Me.Label23.Text = "Label23"
         '
         'TextBox23
         '
-        Me.TextBox23.Location = New System.Drawing.Point(496, 1854)
+        Me.TextBox23.Location = New System.Drawing.Point(496, 1634)
         Me.TextBox23.Name = "TextBox23"
         Me.TextBox23.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox23.TabIndex = 145
+        Me.TextBox23.TabIndex = 114
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(652, 1854)
+        Me.Label29.Location = New System.Drawing.Point(652, 1634)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 146
+        Me.Label29.TabIndex = 115
         Me.Label29.Text = "Label29"
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(778, 1854)
+        Me.TextBox22.Location = New System.Drawing.Point(778, 1634)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox22.TabIndex = 147
+        Me.TextBox22.TabIndex = 116
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 1900)
+        Me.Label28.Location = New System.Drawing.Point(8, 1680)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 148
+        Me.Label28.TabIndex = 117
         Me.Label28.Text = "Label28"
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(134, 1900)
+        Me.TextBox21.Location = New System.Drawing.Point(134, 1680)
         Me.TextBox21.Name = "TextBox21"
         Me.TextBox21.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox21.TabIndex = 149
+        Me.TextBox21.TabIndex = 118
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(290, 1900)
+        Me.Label27.Location = New System.Drawing.Point(290, 1680)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 150
+        Me.Label27.TabIndex = 119
         Me.Label27.Text = "Label27"
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(416, 1900)
+        Me.TextBox20.Location = New System.Drawing.Point(416, 1680)
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox20.TabIndex = 151
+        Me.TextBox20.TabIndex = 120
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(572, 1900)
+        Me.Label26.Location = New System.Drawing.Point(572, 1680)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 152
+        Me.Label26.TabIndex = 121
         Me.Label26.Text = "Label26"
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(698, 1900)
+        Me.TextBox19.Location = New System.Drawing.Point(698, 1680)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox19.TabIndex = 153
+        Me.TextBox19.TabIndex = 122
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(854, 1900)
+        Me.Label25.Location = New System.Drawing.Point(854, 1680)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 154
+        Me.Label25.TabIndex = 123
         Me.Label25.Text = "Label25"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(8, 1926)
+        Me.TextBox18.Location = New System.Drawing.Point(8, 1706)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 155
+        Me.TextBox18.TabIndex = 124
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(164, 1926)
+        Me.Label24.Location = New System.Drawing.Point(164, 1706)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 156
+        Me.Label24.TabIndex = 125
         Me.Label24.Text = "Label24"
         '
         'TextBox31
         '
-        Me.TextBox31.Location = New System.Drawing.Point(290, 1926)
+        Me.TextBox31.Location = New System.Drawing.Point(290, 1706)
         Me.TextBox31.Name = "TextBox31"
         Me.TextBox31.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox31.TabIndex = 157
+        Me.TextBox31.TabIndex = 126
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(446, 1926)
+        Me.Label38.Location = New System.Drawing.Point(446, 1706)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 158
+        Me.Label38.TabIndex = 127
         Me.Label38.Text = "Label38"
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(572, 1926)
+        Me.TextBox30.Location = New System.Drawing.Point(572, 1706)
         Me.TextBox30.Name = "TextBox30"
         Me.TextBox30.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox30.TabIndex = 159
+        Me.TextBox30.TabIndex = 128
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(728, 1926)
+        Me.Label36.Location = New System.Drawing.Point(728, 1706)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 160
+        Me.Label36.TabIndex = 129
         Me.Label36.Text = "Label36"
         '
         'TextBox29
         '
-        Me.TextBox29.Location = New System.Drawing.Point(8, 1952)
+        Me.TextBox29.Location = New System.Drawing.Point(8, 1732)
         Me.TextBox29.Name = "TextBox29"
         Me.TextBox29.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox29.TabIndex = 161
+        Me.TextBox29.TabIndex = 130
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(164, 1952)
+        Me.Label35.Location = New System.Drawing.Point(164, 1732)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 162
+        Me.Label35.TabIndex = 131
         Me.Label35.Text = "Label35"
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(290, 1952)
+        Me.TextBox28.Location = New System.Drawing.Point(290, 1732)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox28.TabIndex = 163
+        Me.TextBox28.TabIndex = 132
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(446, 1952)
+        Me.Label34.Location = New System.Drawing.Point(446, 1732)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 164
+        Me.Label34.TabIndex = 133
         Me.Label34.Text = "Label34"
         '
         'TextBox27
         '
-        Me.TextBox27.Location = New System.Drawing.Point(572, 1952)
+        Me.TextBox27.Location = New System.Drawing.Point(572, 1732)
         Me.TextBox27.Name = "TextBox27"
         Me.TextBox27.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox27.TabIndex = 165
+        Me.TextBox27.TabIndex = 134
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(728, 1952)
+        Me.Label33.Location = New System.Drawing.Point(728, 1732)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 166
+        Me.Label33.TabIndex = 135
         Me.Label33.Text = "Label33"
         '
         'TextBox26
         '
-        Me.TextBox26.Location = New System.Drawing.Point(8, 1978)
+        Me.TextBox26.Location = New System.Drawing.Point(8, 1758)
         Me.TextBox26.Name = "TextBox26"
         Me.TextBox26.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox26.TabIndex = 167
+        Me.TextBox26.TabIndex = 136
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(164, 1978)
+        Me.Label32.Location = New System.Drawing.Point(164, 1758)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 168
+        Me.Label32.TabIndex = 137
         Me.Label32.Text = "Label32"
         '
         'TextBox25
         '
-        Me.TextBox25.Location = New System.Drawing.Point(290, 1978)
+        Me.TextBox25.Location = New System.Drawing.Point(290, 1758)
         Me.TextBox25.Name = "TextBox25"
         Me.TextBox25.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox25.TabIndex = 169
+        Me.TextBox25.TabIndex = 138
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(446, 1978)
+        Me.Label31.Location = New System.Drawing.Point(446, 1758)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 170
+        Me.Label31.TabIndex = 139
         Me.Label31.Text = "Label31"
         '
         'TextBox24
         '
-        Me.TextBox24.Location = New System.Drawing.Point(572, 1978)
+        Me.TextBox24.Location = New System.Drawing.Point(572, 1758)
         Me.TextBox24.Name = "TextBox24"
         Me.TextBox24.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox24.TabIndex = 171
+        Me.TextBox24.TabIndex = 140
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(728, 1978)
+        Me.Label30.Location = New System.Drawing.Point(728, 1758)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 172
+        Me.Label30.TabIndex = 141
         Me.Label30.Text = "Label30"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(854, 1978)
+        Me.Label37.Location = New System.Drawing.Point(854, 1758)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 173
+        Me.Label37.TabIndex = 142
         Me.Label37.Text = "Label37"
         '
         'TextBox32
         '
-        Me.TextBox32.Location = New System.Drawing.Point(8, 2004)
+        Me.TextBox32.Location = New System.Drawing.Point(8, 1784)
         Me.TextBox32.Name = "TextBox32"
         Me.TextBox32.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox32.TabIndex = 174
+        Me.TextBox32.TabIndex = 143
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(164, 2004)
+        Me.Label39.Location = New System.Drawing.Point(164, 1784)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 175
+        Me.Label39.TabIndex = 144
         Me.Label39.Text = "Label39"
-        '
-        'RadioButton7
-        '
-        Me.RadioButton7.Location = New System.Drawing.Point(290, 2004)
-        Me.RadioButton7.Name = "RadioButton7"
-        Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton7.TabIndex = 176
-        Me.RadioButton7.Text = "RadioButton7"
-        '
-        'RadioButton26
-        '
-        Me.RadioButton26.Location = New System.Drawing.Point(436, 2004)
-        Me.RadioButton26.Name = "RadioButton26"
-        Me.RadioButton26.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton26.TabIndex = 177
-        Me.RadioButton26.Text = "RadioButton26"
         '
         'Panel20
         '
-        Me.Panel20.Location = New System.Drawing.Point(582, 2004)
+        Me.Panel20.Controls.Add(Me.RadioButton27)
+        Me.Panel20.Controls.Add(Me.RadioButton28)
+        Me.Panel20.Location = New System.Drawing.Point(290, 1784)
         Me.Panel20.Name = "Panel20"
-        Me.Panel20.Size = New System.Drawing.Size(200, 40)
-        Me.Panel20.TabIndex = 178
+        Me.Panel20.Size = New System.Drawing.Size(298, 32)
+        Me.Panel20.TabIndex = 145
         '
         'RadioButton27
         '
-        Me.RadioButton27.Location = New System.Drawing.Point(788, 2004)
+        Me.RadioButton27.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton27.Name = "RadioButton27"
         Me.RadioButton27.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton27.TabIndex = 179
+        Me.RadioButton27.TabIndex = 0
         Me.RadioButton27.Text = "RadioButton27"
         '
         'RadioButton28
         '
-        Me.RadioButton28.Location = New System.Drawing.Point(8, 2050)
+        Me.RadioButton28.Location = New System.Drawing.Point(152, 6)
         Me.RadioButton28.Name = "RadioButton28"
         Me.RadioButton28.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton28.TabIndex = 180
+        Me.RadioButton28.TabIndex = 1
         Me.RadioButton28.Text = "RadioButton28"
         '
         'Panel21
         '
-        Me.Panel21.Location = New System.Drawing.Point(154, 2050)
+        Me.Panel21.Controls.Add(Me.RadioButton29)
+        Me.Panel21.Controls.Add(Me.RadioButton30)
+        Me.Panel21.Location = New System.Drawing.Point(594, 1784)
         Me.Panel21.Name = "Panel21"
-        Me.Panel21.Size = New System.Drawing.Size(200, 40)
-        Me.Panel21.TabIndex = 181
+        Me.Panel21.Size = New System.Drawing.Size(298, 32)
+        Me.Panel21.TabIndex = 146
         '
         'RadioButton29
         '
-        Me.RadioButton29.Location = New System.Drawing.Point(360, 2050)
+        Me.RadioButton29.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton29.Name = "RadioButton29"
         Me.RadioButton29.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton29.TabIndex = 182
+        Me.RadioButton29.TabIndex = 0
         Me.RadioButton29.Text = "RadioButton29"
         '
         'RadioButton30
         '
-        Me.RadioButton30.Location = New System.Drawing.Point(506, 2050)
+        Me.RadioButton30.Location = New System.Drawing.Point(152, 6)
         Me.RadioButton30.Name = "RadioButton30"
         Me.RadioButton30.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton30.TabIndex = 183
+        Me.RadioButton30.TabIndex = 1
         Me.RadioButton30.Text = "RadioButton30"
         '
         'Panel22
         '
-        Me.Panel22.Location = New System.Drawing.Point(652, 2050)
+        Me.Panel22.Controls.Add(Me.RadioButton31)
+        Me.Panel22.Controls.Add(Me.RadioButton32)
+        Me.Panel22.Location = New System.Drawing.Point(8, 1822)
         Me.Panel22.Name = "Panel22"
-        Me.Panel22.Size = New System.Drawing.Size(200, 40)
-        Me.Panel22.TabIndex = 184
+        Me.Panel22.Size = New System.Drawing.Size(298, 32)
+        Me.Panel22.TabIndex = 147
         '
         'RadioButton31
         '
-        Me.RadioButton31.Location = New System.Drawing.Point(8, 2096)
+        Me.RadioButton31.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton31.Name = "RadioButton31"
         Me.RadioButton31.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton31.TabIndex = 185
+        Me.RadioButton31.TabIndex = 0
         Me.RadioButton31.Text = "RadioButton31"
         '
         'RadioButton32
         '
-        Me.RadioButton32.Location = New System.Drawing.Point(154, 2096)
+        Me.RadioButton32.Location = New System.Drawing.Point(152, 6)
         Me.RadioButton32.Name = "RadioButton32"
         Me.RadioButton32.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton32.TabIndex = 186
+        Me.RadioButton32.TabIndex = 1
         Me.RadioButton32.Text = "RadioButton32"
         '
         'ToolStrip1
@@ -2950,7 +2989,7 @@ Partial Class Form87
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 187
+        Me.ToolStrip1.TabIndex = 148
         '
         'ToolStripButton1
         '
@@ -2979,146 +3018,146 @@ Partial Class Form87
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(300, 2096)
+        Me.Label10.Location = New System.Drawing.Point(312, 1822)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 188
+        Me.Label10.TabIndex = 149
         Me.Label10.Text = "Label10"
         '
         'Label135
         '
-        Me.Label135.Location = New System.Drawing.Point(426, 2096)
+        Me.Label135.Location = New System.Drawing.Point(438, 1822)
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
-        Me.Label135.TabIndex = 189
+        Me.Label135.TabIndex = 150
         Me.Label135.Text = "Label135"
         '
         'Label136
         '
-        Me.Label136.Location = New System.Drawing.Point(552, 2096)
+        Me.Label136.Location = New System.Drawing.Point(564, 1822)
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
-        Me.Label136.TabIndex = 190
+        Me.Label136.TabIndex = 151
         Me.Label136.Text = "Label136"
         '
         'Label133
         '
-        Me.Label133.Location = New System.Drawing.Point(678, 2096)
+        Me.Label133.Location = New System.Drawing.Point(690, 1822)
         Me.Label133.Name = "Label133"
         Me.Label133.Size = New System.Drawing.Size(120, 20)
-        Me.Label133.TabIndex = 191
+        Me.Label133.TabIndex = 152
         Me.Label133.Text = "Label133"
         '
         'Label134
         '
-        Me.Label134.Location = New System.Drawing.Point(804, 2096)
+        Me.Label134.Location = New System.Drawing.Point(816, 1822)
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
-        Me.Label134.TabIndex = 192
+        Me.Label134.TabIndex = 153
         Me.Label134.Text = "Label134"
         '
         'Label131
         '
-        Me.Label131.Location = New System.Drawing.Point(8, 2122)
+        Me.Label131.Location = New System.Drawing.Point(8, 1860)
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
-        Me.Label131.TabIndex = 193
+        Me.Label131.TabIndex = 154
         Me.Label131.Text = "Label131"
         '
         'Label132
         '
-        Me.Label132.Location = New System.Drawing.Point(134, 2122)
+        Me.Label132.Location = New System.Drawing.Point(134, 1860)
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New System.Drawing.Size(120, 20)
-        Me.Label132.TabIndex = 194
+        Me.Label132.TabIndex = 155
         Me.Label132.Text = "Label132"
         '
         'Label127
         '
-        Me.Label127.Location = New System.Drawing.Point(260, 2122)
+        Me.Label127.Location = New System.Drawing.Point(260, 1860)
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
-        Me.Label127.TabIndex = 195
+        Me.Label127.TabIndex = 156
         Me.Label127.Text = "Label127"
         '
         'Label130
         '
-        Me.Label130.Location = New System.Drawing.Point(386, 2122)
+        Me.Label130.Location = New System.Drawing.Point(386, 1860)
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New System.Drawing.Size(120, 20)
-        Me.Label130.TabIndex = 196
+        Me.Label130.TabIndex = 157
         Me.Label130.Text = "Label130"
         '
         'Label116
         '
-        Me.Label116.Location = New System.Drawing.Point(512, 2122)
+        Me.Label116.Location = New System.Drawing.Point(512, 1860)
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
-        Me.Label116.TabIndex = 197
+        Me.Label116.TabIndex = 158
         Me.Label116.Text = "Label116"
         '
         'Label117
         '
-        Me.Label117.Location = New System.Drawing.Point(638, 2122)
+        Me.Label117.Location = New System.Drawing.Point(638, 1860)
         Me.Label117.Name = "Label117"
         Me.Label117.Size = New System.Drawing.Size(120, 20)
-        Me.Label117.TabIndex = 198
+        Me.Label117.TabIndex = 159
         Me.Label117.Text = "Label117"
         '
         'Label114
         '
-        Me.Label114.Location = New System.Drawing.Point(764, 2122)
+        Me.Label114.Location = New System.Drawing.Point(764, 1860)
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(120, 20)
-        Me.Label114.TabIndex = 199
+        Me.Label114.TabIndex = 160
         Me.Label114.Text = "Label114"
         '
         'Label115
         '
-        Me.Label115.Location = New System.Drawing.Point(8, 2148)
+        Me.Label115.Location = New System.Drawing.Point(8, 1886)
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
-        Me.Label115.TabIndex = 200
+        Me.Label115.TabIndex = 161
         Me.Label115.Text = "Label115"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(134, 2148)
+        Me.Label13.Location = New System.Drawing.Point(134, 1886)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 201
+        Me.Label13.TabIndex = 162
         Me.Label13.Text = "Label13"
         '
         'Label113
         '
-        Me.Label113.Location = New System.Drawing.Point(260, 2148)
+        Me.Label113.Location = New System.Drawing.Point(260, 1886)
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(120, 20)
-        Me.Label113.TabIndex = 202
+        Me.Label113.TabIndex = 163
         Me.Label113.Text = "Label113"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(386, 2148)
+        Me.Label11.Location = New System.Drawing.Point(386, 1886)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 203
+        Me.Label11.TabIndex = 164
         Me.Label11.Text = "Label11"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(512, 2148)
+        Me.Label12.Location = New System.Drawing.Point(512, 1886)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 204
+        Me.Label12.TabIndex = 165
         Me.Label12.Text = "Label12"
         '
         'Label126
         '
-        Me.Label126.Location = New System.Drawing.Point(638, 2148)
+        Me.Label126.Location = New System.Drawing.Point(638, 1886)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
-        Me.Label126.TabIndex = 205
+        Me.Label126.TabIndex = 166
         Me.Label126.Text = "Label126"
         '
         'StatusStrip1
@@ -3126,94 +3165,94 @@ Partial Class Form87
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 695)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.StatusStrip1.TabIndex = 206
+        Me.StatusStrip1.TabIndex = 167
         '
         'Label137
         '
-        Me.Label137.Location = New System.Drawing.Point(764, 2148)
+        Me.Label137.Location = New System.Drawing.Point(764, 1886)
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(120, 20)
-        Me.Label137.TabIndex = 207
+        Me.Label137.TabIndex = 168
         Me.Label137.Text = "Label137"
         '
         'Label138
         '
-        Me.Label138.Location = New System.Drawing.Point(8, 2174)
+        Me.Label138.Location = New System.Drawing.Point(8, 1912)
         Me.Label138.Name = "Label138"
         Me.Label138.Size = New System.Drawing.Size(120, 20)
-        Me.Label138.TabIndex = 208
+        Me.Label138.TabIndex = 169
         Me.Label138.Text = "Label138"
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(134, 2174)
+        Me.CheckBox1.Location = New System.Drawing.Point(134, 1912)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox1.TabIndex = 209
+        Me.CheckBox1.TabIndex = 170
         Me.CheckBox1.Text = "CheckBox1"
         '
         'Label139
         '
-        Me.Label139.Location = New System.Drawing.Point(280, 2174)
+        Me.Label139.Location = New System.Drawing.Point(280, 1912)
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
-        Me.Label139.TabIndex = 210
+        Me.Label139.TabIndex = 171
         Me.Label139.Text = "Label139"
         '
         'Label140
         '
-        Me.Label140.Location = New System.Drawing.Point(406, 2174)
+        Me.Label140.Location = New System.Drawing.Point(406, 1912)
         Me.Label140.Name = "Label140"
         Me.Label140.Size = New System.Drawing.Size(120, 20)
-        Me.Label140.TabIndex = 211
+        Me.Label140.TabIndex = 172
         Me.Label140.Text = ""
         '
         'Label141
         '
-        Me.Label141.Location = New System.Drawing.Point(532, 2174)
+        Me.Label141.Location = New System.Drawing.Point(532, 1912)
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New System.Drawing.Size(120, 20)
-        Me.Label141.TabIndex = 212
+        Me.Label141.TabIndex = 173
         Me.Label141.Text = ""
         '
         'Label142
         '
-        Me.Label142.Location = New System.Drawing.Point(658, 2174)
+        Me.Label142.Location = New System.Drawing.Point(658, 1912)
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(120, 20)
-        Me.Label142.TabIndex = 213
+        Me.Label142.TabIndex = 174
         Me.Label142.Text = "Label142"
         '
         'Label144
         '
-        Me.Label144.Location = New System.Drawing.Point(784, 2174)
+        Me.Label144.Location = New System.Drawing.Point(784, 1912)
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(120, 20)
-        Me.Label144.TabIndex = 214
+        Me.Label144.TabIndex = 175
         Me.Label144.Text = "Label144"
         '
         'Label143
         '
-        Me.Label143.Location = New System.Drawing.Point(8, 2200)
+        Me.Label143.Location = New System.Drawing.Point(8, 1938)
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New System.Drawing.Size(120, 20)
-        Me.Label143.TabIndex = 215
+        Me.Label143.TabIndex = 176
         Me.Label143.Text = "Label143"
         '
         'Label146
         '
-        Me.Label146.Location = New System.Drawing.Point(134, 2200)
+        Me.Label146.Location = New System.Drawing.Point(134, 1938)
         Me.Label146.Name = "Label146"
         Me.Label146.Size = New System.Drawing.Size(120, 20)
-        Me.Label146.TabIndex = 216
+        Me.Label146.TabIndex = 177
         Me.Label146.Text = ""
         '
         'Label145
         '
-        Me.Label145.Location = New System.Drawing.Point(260, 2200)
+        Me.Label145.Location = New System.Drawing.Point(260, 1938)
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New System.Drawing.Size(120, 20)
-        Me.Label145.TabIndex = 217
+        Me.Label145.TabIndex = 178
         Me.Label145.Text = ""
         '
         'OpenFileDialog1
@@ -3276,47 +3315,21 @@ Partial Class Form87
         Me.Controls.Add(Me.RadioButton5)
         Me.Controls.Add(Me.RadioButton6)
         Me.Controls.Add(Me.Panel9)
-        Me.Controls.Add(Me.RadioButton3)
         Me.Controls.Add(Me.Panel8)
-        Me.Controls.Add(Me.RadioButton1)
-        Me.Controls.Add(Me.RadioButton2)
         Me.Controls.Add(Me.Panel7)
         Me.Controls.Add(Me.Panel23)
-        Me.Controls.Add(Me.RadioButton33)
-        Me.Controls.Add(Me.RadioButton34)
         Me.Controls.Add(Me.Panel15)
-        Me.Controls.Add(Me.RadioButton17)
-        Me.Controls.Add(Me.RadioButton18)
         Me.Controls.Add(Me.Panel24)
-        Me.Controls.Add(Me.RadioButton35)
-        Me.Controls.Add(Me.RadioButton36)
         Me.Controls.Add(Me.Panel14)
-        Me.Controls.Add(Me.RadioButton15)
-        Me.Controls.Add(Me.RadioButton16)
         Me.Controls.Add(Me.Panel25)
-        Me.Controls.Add(Me.RadioButton37)
-        Me.Controls.Add(Me.RadioButton38)
         Me.Controls.Add(Me.Panel16)
-        Me.Controls.Add(Me.RadioButton19)
-        Me.Controls.Add(Me.RadioButton20)
         Me.Controls.Add(Me.Panel26)
-        Me.Controls.Add(Me.RadioButton39)
-        Me.Controls.Add(Me.RadioButton40)
         Me.Controls.Add(Me.Panel13)
-        Me.Controls.Add(Me.RadioButton13)
-        Me.Controls.Add(Me.RadioButton14)
         Me.Controls.Add(Me.Panel17)
-        Me.Controls.Add(Me.RadioButton21)
-        Me.Controls.Add(Me.RadioButton22)
         Me.Controls.Add(Me.Panel12)
-        Me.Controls.Add(Me.RadioButton12)
         Me.Controls.Add(Me.Panel18)
-        Me.Controls.Add(Me.RadioButton23)
-        Me.Controls.Add(Me.RadioButton24)
         Me.Controls.Add(Me.Panel11)
         Me.Controls.Add(Me.Panel19)
-        Me.Controls.Add(Me.RadioButton25)
-        Me.Controls.Add(Me.RadioButton8)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.TextBox33)
         Me.Controls.Add(Me.Label42)
@@ -3331,10 +3344,6 @@ Partial Class Form87
         Me.Controls.Add(Me.TextBox39)
         Me.Controls.Add(Me.TextBox40)
         Me.Controls.Add(Me.Label50)
-        Me.Controls.Add(Me.RadioButton57)
-        Me.Controls.Add(Me.RadioButton58)
-        Me.Controls.Add(Me.RadioButton59)
-        Me.Controls.Add(Me.RadioButton60)
         Me.Controls.Add(Me.TextBox51)
         Me.Controls.Add(Me.Label63)
         Me.Controls.Add(Me.TextBox52)
@@ -3347,7 +3356,6 @@ Partial Class Form87
         Me.Controls.Add(Me.Label67)
         Me.Controls.Add(Me.TextBox56)
         Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.RadioButton61)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label1)
@@ -3405,17 +3413,9 @@ Partial Class Form87
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.TextBox32)
         Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.RadioButton7)
-        Me.Controls.Add(Me.RadioButton26)
         Me.Controls.Add(Me.Panel20)
-        Me.Controls.Add(Me.RadioButton27)
-        Me.Controls.Add(Me.RadioButton28)
         Me.Controls.Add(Me.Panel21)
-        Me.Controls.Add(Me.RadioButton29)
-        Me.Controls.Add(Me.RadioButton30)
         Me.Controls.Add(Me.Panel22)
-        Me.Controls.Add(Me.RadioButton31)
-        Me.Controls.Add(Me.RadioButton32)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label135)
         Me.Controls.Add(Me.Label136)

@@ -71,8 +71,8 @@ Partial Class Form9
         Me.Label78 = New System.Windows.Forms.Label()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
@@ -91,9 +91,9 @@ Partial Class Form9
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.Label55 = New System.Windows.Forms.Label()
-        Me.Label58 = New System.Windows.Forms.Label()
         Me.Label56 = New System.Windows.Forms.Label()
         Me.Label57 = New System.Windows.Forms.Label()
+        Me.Label58 = New System.Windows.Forms.Label()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
         Me.ListBox5 = New System.Windows.Forms.ListBox()
         Me.ListBox6 = New System.Windows.Forms.ListBox()
@@ -105,8 +105,8 @@ Partial Class Form9
         Me.ListBox7 = New System.Windows.Forms.ListBox()
         Me.ListBox8 = New System.Windows.Forms.ListBox()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
-        Me.Label72 = New System.Windows.Forms.Label()
         Me.Label63 = New System.Windows.Forms.Label()
+        Me.Label72 = New System.Windows.Forms.Label()
         Me.Label68 = New System.Windows.Forms.Label()
         Me.Label69 = New System.Windows.Forms.Label()
         Me.Label70 = New System.Windows.Forms.Label()
@@ -179,15 +179,15 @@ Partial Class Form9
         Me.Label27 = New System.Windows.Forms.Label()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label37 = New System.Windows.Forms.Label()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label36 = New System.Windows.Forms.Label()
-        Me.Label37 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label39 = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label39 = New System.Windows.Forms.Label()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.Label41 = New System.Windows.Forms.Label()
@@ -196,10 +196,10 @@ Partial Class Form9
         Me.Label43 = New System.Windows.Forms.Label()
         Me.Label44 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.Label45 = New System.Windows.Forms.Label()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label46 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label45 = New System.Windows.Forms.Label()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.MainMenu1 = New System.Windows.Forms.MainMenu()
         Me.MenuItem8 = New System.Windows.Forms.MenuItem()
@@ -224,8 +224,8 @@ Partial Class Form9
         Me.Label32 = New System.Windows.Forms.Label()
         Me.Label33 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label34 = New System.Windows.Forms.Label()
         Me.Label50 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
         Me.Label49 = New System.Windows.Forms.Label()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox9.SuspendLayout()
@@ -358,21 +358,12 @@ Partial Class Form9
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
         Me.GroupBox11.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 14
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
-        '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
         '
         'Label80
         '
@@ -382,517 +373,515 @@ Partial Class Form9
         Me.Label80.TabIndex = 15
         Me.Label80.Text = "Label80"
         '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(764, 40)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 16
+        Me.Label81.Text = "Label81"
+        '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(764, 40)
+        Me.Button20.Location = New System.Drawing.Point(8, 66)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 16
+        Me.Button20.TabIndex = 17
         Me.Button20.Text = "Button20"
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(8, 72)
+        Me.Label82.Location = New System.Drawing.Point(114, 66)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
-        Me.Label82.TabIndex = 17
+        Me.Label82.TabIndex = 18
         Me.Label82.Text = "Label82"
         '
         'GroupBox12
         '
-        Me.GroupBox12.Controls.Add(Me.Label84)
-        Me.GroupBox12.Controls.Add(Me.Label85)
-        Me.GroupBox12.Location = New System.Drawing.Point(356, 8)
+        Me.GroupBox12.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox12.TabIndex = 18
+        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.TabIndex = 19
         Me.GroupBox12.Text = "GroupBox12"
         Me.GroupBox12.Visible = False
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(8, 20)
+        Me.Label84.Location = New System.Drawing.Point(240, 66)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
-        Me.Label84.TabIndex = 0
+        Me.Label84.TabIndex = 20
         Me.Label84.Text = "Label84"
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(134, 20)
+        Me.Label85.Location = New System.Drawing.Point(366, 66)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 1
+        Me.Label85.TabIndex = 21
         Me.Label85.Text = "Label85"
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(134, 72)
+        Me.Label87.Location = New System.Drawing.Point(492, 66)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 19
+        Me.Label87.TabIndex = 22
         Me.Label87.Text = "Label87"
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(260, 72)
+        Me.Label86.Location = New System.Drawing.Point(618, 66)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 20
+        Me.Label86.TabIndex = 23
         Me.Label86.Text = "Label86"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(386, 72)
+        Me.Button21.Location = New System.Drawing.Point(744, 66)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 21
+        Me.Button21.TabIndex = 24
         Me.Button21.Text = "Button21"
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(492, 72)
+        Me.Button22.Location = New System.Drawing.Point(850, 66)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
-        Me.Button22.TabIndex = 22
+        Me.Button22.TabIndex = 25
         Me.Button22.Text = "Button22"
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(598, 72)
+        Me.Label83.Location = New System.Drawing.Point(8, 98)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 23
+        Me.Label83.TabIndex = 26
         Me.Label83.Text = "Label83"
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label30)
-        Me.GroupBox6.Controls.Add(Me.Label51)
-        Me.GroupBox6.Location = New System.Drawing.Point(624, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(626, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox6.TabIndex = 24
+        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.TabIndex = 27
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 20)
+        Me.Label30.Location = New System.Drawing.Point(134, 98)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 0
+        Me.Label30.TabIndex = 28
         Me.Label30.Text = "Label30"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 20)
+        Me.Label51.Location = New System.Drawing.Point(260, 98)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 1
+        Me.Label51.TabIndex = 29
         Me.Label51.Text = "Label51"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(724, 72)
+        Me.Label52.Location = New System.Drawing.Point(386, 98)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 25
+        Me.Label52.TabIndex = 30
         Me.Label52.Text = "Label52"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(850, 72)
+        Me.Label53.Location = New System.Drawing.Point(512, 98)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 26
+        Me.Label53.TabIndex = 31
         Me.Label53.Text = "Label53"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label54)
-        Me.GroupBox7.Controls.Add(Me.Label55)
-        Me.GroupBox7.Controls.Add(Me.Label58)
         Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 27
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 32
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 20)
+        Me.Label54.Location = New System.Drawing.Point(638, 98)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 0
+        Me.Label54.TabIndex = 33
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(134, 20)
+        Me.Label55.Location = New System.Drawing.Point(764, 98)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 1
+        Me.Label55.TabIndex = 34
         Me.Label55.Text = "Label55"
-        '
-        'Label58
-        '
-        Me.Label58.Location = New System.Drawing.Point(8, 46)
-        Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 2
-        Me.Label58.Text = "Label58"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(8, 104)
+        Me.Label56.Location = New System.Drawing.Point(8, 124)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 28
+        Me.Label56.TabIndex = 35
         Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(134, 104)
+        Me.Label57.Location = New System.Drawing.Point(134, 124)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 29
+        Me.Label57.TabIndex = 36
         Me.Label57.Text = "Label57"
+        '
+        'Label58
+        '
+        Me.Label58.Location = New System.Drawing.Point(260, 124)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(120, 20)
+        Me.Label58.TabIndex = 37
+        Me.Label58.Text = "Label58"
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(260, 104)
+        Me.ListBox4.Location = New System.Drawing.Point(386, 124)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 30
+        Me.ListBox4.TabIndex = 38
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(466, 104)
+        Me.ListBox5.Location = New System.Drawing.Point(592, 124)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 31
+        Me.ListBox5.TabIndex = 39
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(672, 104)
+        Me.ListBox6.Location = New System.Drawing.Point(8, 225)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 32
+        Me.ListBox6.TabIndex = 40
         '
         'GroupBox8
         '
-        Me.GroupBox8.Controls.Add(Me.Label59)
-        Me.GroupBox8.Controls.Add(Me.Label60)
-        Me.GroupBox8.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox8.TabIndex = 33
+        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.TabIndex = 41
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(8, 20)
+        Me.Label59.Location = New System.Drawing.Point(214, 225)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 0
+        Me.Label59.TabIndex = 42
         Me.Label59.Text = "Label59"
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 20)
+        Me.Label60.Location = New System.Drawing.Point(340, 225)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 1
+        Me.Label60.TabIndex = 43
         Me.Label60.Text = "Label60"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(8, 205)
+        Me.Label62.Location = New System.Drawing.Point(466, 225)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 34
+        Me.Label62.TabIndex = 44
         Me.Label62.Text = "Label62"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(134, 205)
+        Me.Label61.Location = New System.Drawing.Point(592, 225)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 35
+        Me.Label61.TabIndex = 45
         Me.Label61.Text = "Label61"
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(260, 205)
+        Me.ListBox7.Location = New System.Drawing.Point(718, 225)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 36
+        Me.ListBox7.TabIndex = 46
         '
         'ListBox8
         '
-        Me.ListBox8.Location = New System.Drawing.Point(466, 205)
+        Me.ListBox8.Location = New System.Drawing.Point(8, 326)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 37
+        Me.ListBox8.TabIndex = 47
         '
         'GroupBox10
         '
-        Me.GroupBox10.Controls.Add(Me.Label72)
         Me.GroupBox10.Controls.Add(Me.Label63)
-        Me.GroupBox10.Location = New System.Drawing.Point(544, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox10.TabIndex = 38
+        Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox10.TabIndex = 48
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
-        'Label72
-        '
-        Me.Label72.Location = New System.Drawing.Point(8, 20)
-        Me.Label72.Name = "Label72"
-        Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 0
-        Me.Label72.Text = "Label72"
-        '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(134, 20)
+        Me.Label63.Location = New System.Drawing.Point(8, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 1
+        Me.Label63.TabIndex = 0
         Me.Label63.Text = "Label63"
+        '
+        'Label72
+        '
+        Me.Label72.Location = New System.Drawing.Point(214, 326)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(120, 20)
+        Me.Label72.TabIndex = 49
+        Me.Label72.Text = "Label72"
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(672, 205)
+        Me.Label68.Location = New System.Drawing.Point(340, 326)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 39
+        Me.Label68.TabIndex = 50
         Me.Label68.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(798, 205)
+        Me.Label69.Location = New System.Drawing.Point(466, 326)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 40
+        Me.Label69.TabIndex = 51
         Me.Label69.Text = ""
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(8, 306)
+        Me.Label70.Location = New System.Drawing.Point(592, 326)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 41
+        Me.Label70.TabIndex = 52
         Me.Label70.Text = ""
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(134, 306)
+        Me.Label71.Location = New System.Drawing.Point(718, 326)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 42
+        Me.Label71.TabIndex = 53
         Me.Label71.Text = ""
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(260, 306)
+        Me.Label66.Location = New System.Drawing.Point(844, 326)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 43
+        Me.Label66.TabIndex = 54
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(386, 306)
+        Me.Label67.Location = New System.Drawing.Point(8, 427)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 44
+        Me.Label67.TabIndex = 55
         Me.Label67.Text = "Label67"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(512, 306)
+        Me.Label65.Location = New System.Drawing.Point(134, 427)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 45
+        Me.Label65.TabIndex = 56
         Me.Label65.Text = "Label65"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(638, 306)
+        Me.Label73.Location = New System.Drawing.Point(260, 427)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 46
+        Me.Label73.TabIndex = 57
         Me.Label73.Text = ""
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(764, 306)
+        Me.Label74.Location = New System.Drawing.Point(386, 427)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 47
+        Me.Label74.TabIndex = 58
         Me.Label74.Text = "Label74"
         '
         'ListBox9
         '
-        Me.ListBox9.Location = New System.Drawing.Point(8, 332)
+        Me.ListBox9.Location = New System.Drawing.Point(512, 427)
         Me.ListBox9.Name = "ListBox9"
         Me.ListBox9.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox9.TabIndex = 48
+        Me.ListBox9.TabIndex = 59
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(214, 332)
+        Me.Button1.Location = New System.Drawing.Point(718, 427)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 49
+        Me.Button1.TabIndex = 60
         Me.Button1.Text = "Button1"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(320, 332)
+        Me.Button2.Location = New System.Drawing.Point(824, 427)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 50
+        Me.Button2.TabIndex = 61
         Me.Button2.Text = "Button2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(426, 332)
+        Me.Button3.Location = New System.Drawing.Point(8, 528)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 51
+        Me.Button3.TabIndex = 62
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(532, 332)
+        Me.Button4.Location = New System.Drawing.Point(114, 528)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 52
+        Me.Button4.TabIndex = 63
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(638, 332)
+        Me.Button5.Location = New System.Drawing.Point(220, 528)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 53
+        Me.Button5.TabIndex = 64
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(744, 332)
+        Me.Button6.Location = New System.Drawing.Point(326, 528)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 54
+        Me.Button6.TabIndex = 65
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(850, 332)
+        Me.Button7.Location = New System.Drawing.Point(432, 528)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 55
+        Me.Button7.TabIndex = 66
         Me.Button7.Text = "Button7"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(8, 433)
+        Me.Button8.Location = New System.Drawing.Point(538, 528)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 56
+        Me.Button8.TabIndex = 67
         Me.Button8.Text = "Button8"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(114, 433)
+        Me.Button9.Location = New System.Drawing.Point(644, 528)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 57
+        Me.Button9.TabIndex = 68
         Me.Button9.Text = "Button9"
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(220, 433)
+        Me.Button10.Location = New System.Drawing.Point(750, 528)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
-        Me.Button10.TabIndex = 58
+        Me.Button10.TabIndex = 69
         Me.Button10.Text = "Button10"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(326, 433)
+        Me.Button11.Location = New System.Drawing.Point(856, 528)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 59
+        Me.Button11.TabIndex = 70
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(432, 433)
+        Me.Button12.Location = New System.Drawing.Point(8, 560)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 60
+        Me.Button12.TabIndex = 71
         Me.Button12.Text = "Button12"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(538, 433)
+        Me.Button13.Location = New System.Drawing.Point(114, 560)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 61
+        Me.Button13.TabIndex = 72
         Me.Button13.Text = "Button13"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(644, 433)
+        Me.Button14.Location = New System.Drawing.Point(220, 560)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 62
+        Me.Button14.TabIndex = 73
         Me.Button14.Text = "Button14"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(750, 433)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(326, 560)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 63
+        Me.DateTimePicker1.TabIndex = 74
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(8, 465)
+        Me.Label90.Location = New System.Drawing.Point(482, 560)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 64
+        Me.Label90.TabIndex = 75
         Me.Label90.Text = "Label90"
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(134, 465)
+        Me.Label88.Location = New System.Drawing.Point(608, 560)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
-        Me.Label88.TabIndex = 65
+        Me.Label88.TabIndex = 76
         Me.Label88.Text = "Label88"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(260, 465)
+        Me.TextBox8.Location = New System.Drawing.Point(734, 560)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 66
+        Me.TextBox8.TabIndex = 77
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(812, 8)
+        Me.GroupBox23.Location = New System.Drawing.Point(562, 8)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 67
+        Me.GroupBox23.TabIndex = 78
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -906,513 +895,509 @@ Partial Class Form9
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(416, 465)
+        Me.Button51.Location = New System.Drawing.Point(8, 592)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 68
+        Me.Button51.TabIndex = 79
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(522, 465)
+        Me.Label218.Location = New System.Drawing.Point(114, 592)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 69
+        Me.Label218.TabIndex = 80
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(648, 465)
+        Me.Label186.Location = New System.Drawing.Point(240, 592)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 70
+        Me.Label186.TabIndex = 81
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(774, 465)
+        Me.Label185.Location = New System.Drawing.Point(366, 592)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 71
+        Me.Label185.TabIndex = 82
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(8, 497)
+        Me.Label191.Location = New System.Drawing.Point(492, 592)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 72
+        Me.Label191.TabIndex = 83
         Me.Label191.Text = "Label191"
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(134, 497)
+        Me.Label89.Location = New System.Drawing.Point(618, 592)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
-        Me.Label89.TabIndex = 73
+        Me.Label89.TabIndex = 84
         Me.Label89.Text = ""
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(260, 497)
+        Me.Label91.Location = New System.Drawing.Point(744, 592)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
-        Me.Label91.TabIndex = 74
+        Me.Label91.TabIndex = 85
         Me.Label91.Text = "Label91"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(386, 497)
+        Me.ComboBox19.Location = New System.Drawing.Point(8, 624)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 75
+        Me.ComboBox19.TabIndex = 86
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(542, 497)
+        Me.Label92.Location = New System.Drawing.Point(164, 624)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
-        Me.Label92.TabIndex = 76
+        Me.Label92.TabIndex = 87
         Me.Label92.Text = "Label92"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(668, 497)
+        Me.Label19.Location = New System.Drawing.Point(290, 624)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 77
+        Me.Label19.TabIndex = 88
         Me.Label19.Text = "Label19"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(794, 497)
+        Me.Label64.Location = New System.Drawing.Point(416, 624)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 78
+        Me.Label64.TabIndex = 89
         Me.Label64.Text = "Label64"
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(8, 524)
+        Me.Label93.Location = New System.Drawing.Point(542, 624)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
-        Me.Label93.TabIndex = 79
+        Me.Label93.TabIndex = 90
         Me.Label93.Text = "Label93"
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(134, 524)
+        Me.ComboBox3.Location = New System.Drawing.Point(668, 624)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 80
+        Me.ComboBox3.TabIndex = 91
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(290, 524)
+        Me.Label94.Location = New System.Drawing.Point(824, 624)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 81
+        Me.Label94.TabIndex = 92
         Me.Label94.Text = "Label94"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(416, 524)
+        Me.Label17.Location = New System.Drawing.Point(8, 651)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 82
+        Me.Label17.TabIndex = 93
         Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(542, 524)
+        Me.Label18.Location = New System.Drawing.Point(134, 651)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 83
+        Me.Label18.TabIndex = 94
         Me.Label18.Text = ""
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(668, 524)
+        Me.TextBox3.Location = New System.Drawing.Point(260, 651)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 84
+        Me.TextBox3.TabIndex = 95
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(824, 524)
+        Me.TextBox2.Location = New System.Drawing.Point(416, 651)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 85
+        Me.TextBox2.TabIndex = 96
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 551)
+        Me.TextBox1.Location = New System.Drawing.Point(572, 651)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 86
+        Me.TextBox1.TabIndex = 97
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(164, 551)
+        Me.Label15.Location = New System.Drawing.Point(728, 651)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 87
+        Me.Label15.TabIndex = 98
         Me.Label15.Text = "Label15"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 551)
+        Me.Label14.Location = New System.Drawing.Point(854, 651)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 88
+        Me.Label14.TabIndex = 99
         Me.Label14.Text = "Label14"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(416, 551)
+        Me.Label13.Location = New System.Drawing.Point(8, 677)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 89
+        Me.Label13.TabIndex = 100
         Me.Label13.Text = "Label13"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(542, 551)
+        Me.Label12.Location = New System.Drawing.Point(134, 677)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 90
+        Me.Label12.TabIndex = 101
         Me.Label12.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(668, 551)
+        Me.Label11.Location = New System.Drawing.Point(260, 677)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 91
+        Me.Label11.TabIndex = 102
         Me.Label11.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(794, 551)
+        Me.Label10.Location = New System.Drawing.Point(386, 677)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 92
+        Me.Label10.TabIndex = 103
         Me.Label10.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 577)
+        Me.Label9.Location = New System.Drawing.Point(512, 677)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 93
+        Me.Label9.TabIndex = 104
         Me.Label9.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(134, 577)
+        Me.Label8.Location = New System.Drawing.Point(638, 677)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 94
+        Me.Label8.TabIndex = 105
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 577)
+        Me.Label7.Location = New System.Drawing.Point(764, 677)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 95
+        Me.Label7.TabIndex = 106
         Me.Label7.Text = ""
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(386, 577)
+        Me.Label6.Location = New System.Drawing.Point(8, 703)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 96
+        Me.Label6.TabIndex = 107
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(512, 577)
+        Me.Label5.Location = New System.Drawing.Point(134, 703)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 97
+        Me.Label5.TabIndex = 108
         Me.Label5.Text = "Label5"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(638, 577)
+        Me.Label4.Location = New System.Drawing.Point(260, 703)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 98
+        Me.Label4.TabIndex = 109
         Me.Label4.Text = "Label4"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(764, 577)
+        Me.Label3.Location = New System.Drawing.Point(386, 703)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 99
+        Me.Label3.TabIndex = 110
         Me.Label3.Text = "Label3"
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 603)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 729)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 100
+        Me.DataGrid1.TabIndex = 111
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(774, 603)
+        Me.Label20.Location = New System.Drawing.Point(774, 729)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 101
+        Me.Label20.TabIndex = 112
         Me.Label20.Text = "Label20"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 809)
+        Me.Label21.Location = New System.Drawing.Point(8, 935)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 102
+        Me.Label21.TabIndex = 113
         Me.Label21.Text = "Label21"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(134, 809)
+        Me.Label23.Location = New System.Drawing.Point(134, 935)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 103
+        Me.Label23.TabIndex = 114
         Me.Label23.Text = "Label23"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(260, 809)
+        Me.Label24.Location = New System.Drawing.Point(260, 935)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 104
+        Me.Label24.TabIndex = 115
         Me.Label24.Text = "Label24"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(386, 809)
+        Me.Label25.Location = New System.Drawing.Point(386, 935)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 105
+        Me.Label25.TabIndex = 116
         Me.Label25.Text = "Label25"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(512, 809)
+        Me.Label26.Location = New System.Drawing.Point(512, 935)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 106
+        Me.Label26.TabIndex = 117
         Me.Label26.Text = "Label26"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(638, 809)
+        Me.Label27.Location = New System.Drawing.Point(638, 935)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 107
+        Me.Label27.TabIndex = 118
         Me.Label27.Text = "Label27"
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(668, 544)
+        Me.ListBox2.Location = New System.Drawing.Point(260, 671)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 108
+        Me.ListBox2.TabIndex = 119
         Me.ListBox2.Visible = False
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label35)
-        Me.GroupBox1.Controls.Add(Me.Label36)
         Me.GroupBox1.Controls.Add(Me.Label37)
-        Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(684, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox1.TabIndex = 109
+        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.TabIndex = 120
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
+        'Label37
+        '
+        Me.Label37.Location = New System.Drawing.Point(8, 20)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.TabIndex = 0
+        Me.Label37.Text = ""
+        '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(8, 20)
+        Me.Label35.Location = New System.Drawing.Point(764, 935)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 0
+        Me.Label35.TabIndex = 121
         Me.Label35.Text = "Label35"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(134, 20)
+        Me.Label36.Location = New System.Drawing.Point(8, 961)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 1
+        Me.Label36.TabIndex = 122
         Me.Label36.Text = "Label36"
-        '
-        'Label37
-        '
-        Me.Label37.Location = New System.Drawing.Point(8, 46)
-        Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 2
-        Me.Label37.Text = ""
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Label39)
         Me.GroupBox2.Controls.Add(Me.TextBox4)
-        Me.GroupBox2.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
-        Me.GroupBox2.TabIndex = 110
+        Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox2.TabIndex = 123
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
-        'Label39
-        '
-        Me.Label39.Location = New System.Drawing.Point(8, 20)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 0
-        Me.Label39.Text = "Label39"
-        '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 20)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 1
+        Me.TextBox4.TabIndex = 0
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(764, 809)
+        Me.ListBox3.Location = New System.Drawing.Point(134, 961)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 111
+        Me.ListBox3.TabIndex = 124
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(8, 910)
+        Me.ComboBox1.Location = New System.Drawing.Point(340, 961)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 112
+        Me.ComboBox1.TabIndex = 125
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(164, 910)
+        Me.Label38.Location = New System.Drawing.Point(496, 961)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 113
+        Me.Label38.TabIndex = 126
         Me.Label38.Text = "Label38"
+        '
+        'Label39
+        '
+        Me.Label39.Location = New System.Drawing.Point(622, 961)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(120, 20)
+        Me.Label39.TabIndex = 127
+        Me.Label39.Text = "Label39"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(290, 910)
+        Me.Label40.Location = New System.Drawing.Point(748, 961)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 114
+        Me.Label40.TabIndex = 128
         Me.Label40.Text = "Label40"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(416, 910)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 1062)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 115
+        Me.TextBox5.TabIndex = 129
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(572, 910)
+        Me.Label41.Location = New System.Drawing.Point(164, 1062)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 116
+        Me.Label41.TabIndex = 130
         Me.Label41.Text = "Label41"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(698, 910)
+        Me.Label42.Location = New System.Drawing.Point(290, 1062)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 117
+        Me.Label42.TabIndex = 131
         Me.Label42.Text = "Label42"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(824, 910)
+        Me.TextBox6.Location = New System.Drawing.Point(416, 1062)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 118
+        Me.TextBox6.TabIndex = 132
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(8, 937)
+        Me.Label43.Location = New System.Drawing.Point(572, 1062)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 119
+        Me.Label43.TabIndex = 133
         Me.Label43.Text = "Label43"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(134, 937)
+        Me.Label44.Location = New System.Drawing.Point(698, 1062)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 120
+        Me.Label44.TabIndex = 134
         Me.Label44.Text = "Label44"
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label45)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.GroupBox3.Controls.Add(Me.Label46)
         Me.GroupBox3.Controls.Add(Me.ListBox1)
-        Me.GroupBox3.Location = New System.Drawing.Point(574, 8)
+        Me.GroupBox3.Location = New System.Drawing.Point(180, 8)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
-        Me.GroupBox3.TabIndex = 121
+        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.TabIndex = 135
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
-        'Label45
-        '
-        Me.Label45.Location = New System.Drawing.Point(8, 20)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 0
-        Me.Label45.Text = "Label45"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 20)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(8, 46)
+        Me.Label46.Location = New System.Drawing.Point(164, 20)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 2
+        Me.Label46.TabIndex = 1
         Me.Label46.Text = "Label46"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(134, 46)
+        Me.ListBox1.Location = New System.Drawing.Point(8, 46)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 3
+        Me.ListBox1.TabIndex = 2
+        '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(824, 1062)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(120, 20)
+        Me.Label45.TabIndex = 136
+        Me.Label45.Text = "Label45"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(260, 937)
+        Me.Label47.Location = New System.Drawing.Point(8, 1088)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 122
+        Me.Label47.TabIndex = 137
         Me.Label47.Text = "Label47"
         '
         'MainMenu1
@@ -1466,133 +1451,131 @@ Partial Class Form9
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(386, 937)
+        Me.Label48.Location = New System.Drawing.Point(134, 1088)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 123
+        Me.Label48.TabIndex = 138
         Me.Label48.Text = "Label48"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(512, 937)
+        Me.Label16.Location = New System.Drawing.Point(260, 1088)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 124
+        Me.Label16.TabIndex = 139
         Me.Label16.Text = "Label16"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(638, 937)
+        Me.Label1.Location = New System.Drawing.Point(386, 1088)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 125
+        Me.Label1.TabIndex = 140
         Me.Label1.Text = "Label1"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(764, 937)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(512, 1088)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 126
+        Me.DateTimePicker2.TabIndex = 141
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 963)
+        Me.Label2.Location = New System.Drawing.Point(668, 1088)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 127
+        Me.Label2.TabIndex = 142
         Me.Label2.Text = "Label2"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(134, 963)
+        Me.Label22.Location = New System.Drawing.Point(794, 1088)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 128
+        Me.Label22.TabIndex = 143
         Me.Label22.Text = "Label22"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(260, 963)
+        Me.Label28.Location = New System.Drawing.Point(8, 1114)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 129
+        Me.Label28.TabIndex = 144
         Me.Label28.Text = "Label28"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(386, 963)
+        Me.Label29.Location = New System.Drawing.Point(134, 1114)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 130
+        Me.Label29.TabIndex = 145
         Me.Label29.Text = "Label29"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label31)
-        Me.GroupBox4.Location = New System.Drawing.Point(512, 963)
+        Me.GroupBox4.Location = New System.Drawing.Point(260, 1114)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox4.TabIndex = 131
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 146
         Me.GroupBox4.Text = "GroupBox4"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(8, 20)
+        Me.Label31.Location = New System.Drawing.Point(466, 1114)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 0
+        Me.Label31.TabIndex = 147
         Me.Label31.Text = "Label31"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(654, 963)
+        Me.Label32.Location = New System.Drawing.Point(592, 1114)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 132
+        Me.Label32.TabIndex = 148
         Me.Label32.Text = "Label32"
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(780, 963)
+        Me.Label33.Location = New System.Drawing.Point(718, 1114)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 133
+        Me.Label33.TabIndex = 149
         Me.Label33.Text = "Label33"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label34)
         Me.GroupBox5.Controls.Add(Me.Label50)
-        Me.GroupBox5.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(478, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox5.TabIndex = 134
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.TabIndex = 150
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label34
-        '
-        Me.Label34.Location = New System.Drawing.Point(8, 20)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 0
-        Me.Label34.Text = "Label34"
-        '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(134, 20)
+        Me.Label50.Location = New System.Drawing.Point(8, 20)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 1
+        Me.Label50.TabIndex = 0
         Me.Label50.Text = ""
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(844, 1114)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(120, 20)
+        Me.Label34.TabIndex = 151
+        Me.Label34.Text = "Label34"
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(8, 1017)
+        Me.Label49.Location = New System.Drawing.Point(8, 1180)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 135
+        Me.Label49.TabIndex = 152
         Me.Label49.Text = "Label49"
         '
         'ToolTip1
@@ -1631,24 +1614,35 @@ Partial Class Form9
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label82)
+        Me.Controls.Add(Me.Label84)
+        Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
         Me.Controls.Add(Me.Label86)
         Me.Controls.Add(Me.Button21)
         Me.Controls.Add(Me.Button22)
         Me.Controls.Add(Me.Label83)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
+        Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label55)
         Me.Controls.Add(Me.Label56)
         Me.Controls.Add(Me.Label57)
+        Me.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
+        Me.Controls.Add(Me.Label59)
+        Me.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.ListBox8)
+        Me.Controls.Add(Me.Label72)
         Me.Controls.Add(Me.Label68)
         Me.Controls.Add(Me.Label69)
         Me.Controls.Add(Me.Label70)
@@ -1717,9 +1711,12 @@ Partial Class Form9
         Me.Controls.Add(Me.Label25)
         Me.Controls.Add(Me.Label26)
         Me.Controls.Add(Me.Label27)
+        Me.Controls.Add(Me.Label35)
+        Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label38)
+        Me.Controls.Add(Me.Label39)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.TextBox5)
         Me.Controls.Add(Me.Label41)
@@ -1727,6 +1724,7 @@ Partial Class Form9
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label44)
+        Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label16)
@@ -1737,8 +1735,10 @@ Partial Class Form9
         Me.Controls.Add(Me.Label28)
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label33)
+        Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.Label49)
         Me.Menu = Me.MainMenu1
         Me.Name = "Form9"

@@ -62,8 +62,8 @@ Partial Class Form90
         Me.Label78 = New System.Windows.Forms.Label()
         Me.Label79 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
-        Me.Label81 = New System.Windows.Forms.Label()
         Me.Label80 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
         Me.Button20 = New System.Windows.Forms.Button()
         Me.Label82 = New System.Windows.Forms.Label()
         Me.GroupBox12 = New System.Windows.Forms.GroupBox()
@@ -135,14 +135,14 @@ Partial Class Form90
         Me.Label22 = New System.Windows.Forms.Label()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Label28 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.Label28 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label36 = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label36 = New System.Windows.Forms.Label()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label34 = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
@@ -151,10 +151,10 @@ Partial Class Form90
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.Label31 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.Label43 = New System.Windows.Forms.Label()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label42 = New System.Windows.Forms.Label()
         Me.MainMenu1 = New System.Windows.Forms.MainMenu()
         Me.MenuItem8 = New System.Windows.Forms.MenuItem()
@@ -178,8 +178,8 @@ Partial Class Form90
         Me.Label46 = New System.Windows.Forms.Label()
         Me.Label47 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
-        Me.Label48 = New System.Windows.Forms.Label()
         Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label48 = New System.Windows.Forms.Label()
         Me.Label50 = New System.Windows.Forms.Label()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -189,9 +189,9 @@ Partial Class Form90
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.Label55 = New System.Windows.Forms.Label()
-        Me.Label58 = New System.Windows.Forms.Label()
         Me.Label56 = New System.Windows.Forms.Label()
         Me.Label57 = New System.Windows.Forms.Label()
+        Me.Label58 = New System.Windows.Forms.Label()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
         Me.ListBox5 = New System.Windows.Forms.ListBox()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
@@ -203,7 +203,6 @@ Partial Class Form90
         Me.ListBox7 = New System.Windows.Forms.ListBox()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
         Me.Label72 = New System.Windows.Forms.Label()
-        Me.Label63 = New System.Windows.Forms.Label()
         Me.Label68 = New System.Windows.Forms.Label()
         Me.Label69 = New System.Windows.Forms.Label()
         Me.Label70 = New System.Windows.Forms.Label()
@@ -212,6 +211,7 @@ Partial Class Form90
         Me.Label67 = New System.Windows.Forms.Label()
         Me.Label65 = New System.Windows.Forms.Label()
         Me.Label64 = New System.Windows.Forms.Label()
+        Me.Label63 = New System.Windows.Forms.Label()
         Me.Label73 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
         Me.ListBox8 = New System.Windows.Forms.ListBox()
@@ -225,6 +225,7 @@ Partial Class Form90
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button10 = New System.Windows.Forms.Button()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.ToolStripMenuItem03 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem02 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem01 = New System.Windows.Forms.ToolStripMenuItem()
@@ -248,11 +249,12 @@ Partial Class Form90
         Me.GroupBox7.SuspendLayout()
         Me.GroupBox8.SuspendLayout()
         Me.GroupBox10.SuspendLayout()
+        Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(8, 8)
+        Me.Button11.Location = New System.Drawing.Point(8, 33)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 0
@@ -260,7 +262,7 @@ Partial Class Form90
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(114, 8)
+        Me.Button12.Location = New System.Drawing.Point(114, 33)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 1
@@ -268,7 +270,7 @@ Partial Class Form90
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(220, 8)
+        Me.Button13.Location = New System.Drawing.Point(220, 33)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 2
@@ -276,7 +278,7 @@ Partial Class Form90
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(326, 8)
+        Me.Button14.Location = New System.Drawing.Point(326, 33)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 3
@@ -284,7 +286,7 @@ Partial Class Form90
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(432, 8)
+        Me.Button15.Location = New System.Drawing.Point(432, 33)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 4
@@ -292,7 +294,7 @@ Partial Class Form90
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(538, 8)
+        Me.Button16.Location = New System.Drawing.Point(538, 33)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 5
@@ -300,7 +302,7 @@ Partial Class Form90
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(644, 8)
+        Me.Button17.Location = New System.Drawing.Point(644, 33)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 6
@@ -308,7 +310,7 @@ Partial Class Form90
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(750, 8)
+        Me.Button18.Location = New System.Drawing.Point(750, 33)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 7
@@ -316,14 +318,14 @@ Partial Class Form90
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(8, 40)
+        Me.ProgressBar1.Location = New System.Drawing.Point(8, 65)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 8
         '
         'GroupBox9
         '
-        Me.GroupBox9.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox9.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 9
@@ -332,7 +334,7 @@ Partial Class Form90
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(164, 40)
+        Me.Label77.Location = New System.Drawing.Point(164, 65)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 10
@@ -340,7 +342,7 @@ Partial Class Form90
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(290, 40)
+        Me.Label75.Location = New System.Drawing.Point(290, 65)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 11
@@ -348,7 +350,7 @@ Partial Class Form90
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(416, 40)
+        Me.Button19.Location = New System.Drawing.Point(416, 65)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 12
@@ -356,7 +358,7 @@ Partial Class Form90
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(522, 40)
+        Me.Label76.Location = New System.Drawing.Point(522, 65)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 13
@@ -365,14 +367,14 @@ Partial Class Form90
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 40)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 65)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 14
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(774, 40)
+        Me.Label207.Location = New System.Drawing.Point(774, 65)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 15
@@ -380,7 +382,7 @@ Partial Class Form90
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(8, 72)
+        Me.Label78.Location = New System.Drawing.Point(8, 97)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 16
@@ -388,7 +390,7 @@ Partial Class Form90
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(134, 72)
+        Me.Label79.Location = New System.Drawing.Point(134, 97)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 17
@@ -396,165 +398,162 @@ Partial Class Form90
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label81)
-        Me.GroupBox11.Location = New System.Drawing.Point(214, 8)
+        Me.GroupBox11.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 18
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
         '
-        'Label81
-        '
-        Me.Label81.Location = New System.Drawing.Point(8, 20)
-        Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(120, 20)
-        Me.Label81.TabIndex = 0
-        Me.Label81.Text = "Label81"
-        '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(260, 72)
+        Me.Label80.Location = New System.Drawing.Point(260, 97)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 19
         Me.Label80.Text = "Label80"
         '
+        'Label81
+        '
+        Me.Label81.Location = New System.Drawing.Point(386, 97)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(120, 20)
+        Me.Label81.TabIndex = 20
+        Me.Label81.Text = "Label81"
+        '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(386, 72)
+        Me.Button20.Location = New System.Drawing.Point(512, 97)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
-        Me.Button20.TabIndex = 20
+        Me.Button20.TabIndex = 21
         Me.Button20.Text = "Button20"
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(492, 72)
+        Me.Label82.Location = New System.Drawing.Point(618, 97)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
-        Me.Label82.TabIndex = 21
+        Me.Label82.TabIndex = 22
         Me.Label82.Text = "Label82"
         '
         'GroupBox12
         '
-        Me.GroupBox12.Controls.Add(Me.Label84)
-        Me.GroupBox12.Controls.Add(Me.Label85)
-        Me.GroupBox12.Location = New System.Drawing.Point(356, 8)
+        Me.GroupBox12.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox12.TabIndex = 22
+        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.TabIndex = 23
         Me.GroupBox12.Text = "GroupBox12"
         Me.GroupBox12.Visible = False
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(8, 20)
+        Me.Label84.Location = New System.Drawing.Point(744, 97)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
-        Me.Label84.TabIndex = 0
+        Me.Label84.TabIndex = 24
         Me.Label84.Text = "Label84"
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(134, 20)
+        Me.Label85.Location = New System.Drawing.Point(8, 129)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
-        Me.Label85.TabIndex = 1
+        Me.Label85.TabIndex = 25
         Me.Label85.Text = "Label85"
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(618, 72)
+        Me.Label87.Location = New System.Drawing.Point(134, 129)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
-        Me.Label87.TabIndex = 23
+        Me.Label87.TabIndex = 26
         Me.Label87.Text = "Label87"
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(744, 72)
+        Me.Label86.Location = New System.Drawing.Point(260, 129)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
-        Me.Label86.TabIndex = 24
+        Me.Label86.TabIndex = 27
         Me.Label86.Text = "Label86"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(870, 72)
+        Me.Button21.Location = New System.Drawing.Point(386, 129)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
-        Me.Button21.TabIndex = 25
+        Me.Button21.TabIndex = 28
         Me.Button21.Text = "Button21"
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(8, 104)
+        Me.Button22.Location = New System.Drawing.Point(492, 129)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
-        Me.Button22.TabIndex = 26
+        Me.Button22.TabIndex = 29
         Me.Button22.Text = "Button22"
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(114, 104)
+        Me.Label83.Location = New System.Drawing.Point(598, 129)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
-        Me.Label83.TabIndex = 27
+        Me.Label83.TabIndex = 30
         Me.Label83.Text = "Label83"
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(240, 104)
+        Me.CheckBox1.Location = New System.Drawing.Point(724, 129)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox1.TabIndex = 28
+        Me.CheckBox1.TabIndex = 31
         Me.CheckBox1.Text = "CheckBox1"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(386, 104)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 161)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 29
+        Me.DateTimePicker2.TabIndex = 32
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(542, 104)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(164, 161)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 30
+        Me.DateTimePicker1.TabIndex = 33
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(698, 104)
+        Me.Label90.Location = New System.Drawing.Point(320, 161)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
-        Me.Label90.TabIndex = 31
+        Me.Label90.TabIndex = 34
         Me.Label90.Text = "Label90"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(824, 104)
+        Me.TextBox8.Location = New System.Drawing.Point(446, 161)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox8.TabIndex = 32
+        Me.TextBox8.TabIndex = 35
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 136)
+        Me.Label19.Location = New System.Drawing.Point(602, 161)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 33
+        Me.Label19.TabIndex = 36
         Me.Label19.Text = "Label19"
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(624, 8)
+        Me.GroupBox23.Location = New System.Drawing.Point(626, 33)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 34
+        Me.GroupBox23.TabIndex = 37
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -568,587 +567,583 @@ Partial Class Form90
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(134, 136)
+        Me.Button51.Location = New System.Drawing.Point(728, 161)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 35
+        Me.Button51.TabIndex = 38
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(240, 136)
+        Me.Label218.Location = New System.Drawing.Point(834, 161)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 36
+        Me.Label218.TabIndex = 39
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(366, 136)
+        Me.Label186.Location = New System.Drawing.Point(8, 193)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 37
+        Me.Label186.TabIndex = 40
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(492, 136)
+        Me.Label185.Location = New System.Drawing.Point(134, 193)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 38
+        Me.Label185.TabIndex = 41
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(618, 136)
+        Me.Label191.Location = New System.Drawing.Point(260, 193)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 39
+        Me.Label191.TabIndex = 42
         Me.Label191.Text = "Label191"
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(744, 136)
+        Me.ComboBox19.Location = New System.Drawing.Point(386, 193)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox19.TabIndex = 40
+        Me.ComboBox19.TabIndex = 43
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(8, 168)
+        Me.PictureBox1.Location = New System.Drawing.Point(542, 193)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 41
+        Me.PictureBox1.TabIndex = 44
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(114, 168)
+        Me.CheckBox2.Location = New System.Drawing.Point(648, 193)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
-        Me.CheckBox2.TabIndex = 42
+        Me.CheckBox2.TabIndex = 45
         Me.CheckBox2.Text = "CheckBox2"
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(260, 168)
+        Me.ComboBox3.Location = New System.Drawing.Point(794, 193)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox3.TabIndex = 43
+        Me.ComboBox3.TabIndex = 46
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(416, 168)
+        Me.Label88.Location = New System.Drawing.Point(8, 279)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
-        Me.Label88.TabIndex = 44
+        Me.Label88.TabIndex = 47
         Me.Label88.Text = "Label88"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(542, 168)
+        Me.TextBox9.Location = New System.Drawing.Point(134, 279)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 45
+        Me.TextBox9.TabIndex = 48
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(698, 168)
+        Me.Label92.Location = New System.Drawing.Point(290, 279)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
-        Me.Label92.TabIndex = 46
+        Me.Label92.TabIndex = 49
         Me.Label92.Text = "Label92"
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(824, 168)
+        Me.Label89.Location = New System.Drawing.Point(416, 279)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
-        Me.Label89.TabIndex = 47
+        Me.Label89.TabIndex = 50
         Me.Label89.Text = "Label89"
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(8, 254)
+        Me.Label91.Location = New System.Drawing.Point(542, 279)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
-        Me.Label91.TabIndex = 48
+        Me.Label91.TabIndex = 51
         Me.Label91.Text = "Label91"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(134, 254)
+        Me.TextBox7.Location = New System.Drawing.Point(668, 279)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 49
+        Me.TextBox7.TabIndex = 52
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(290, 254)
+        Me.ComboBox11.Location = New System.Drawing.Point(824, 279)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox11.TabIndex = 50
+        Me.ComboBox11.TabIndex = 53
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(446, 254)
+        Me.ComboBox5.Location = New System.Drawing.Point(8, 306)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 51
+        Me.ComboBox5.TabIndex = 54
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(602, 254)
+        Me.Label93.Location = New System.Drawing.Point(164, 306)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
-        Me.Label93.TabIndex = 52
+        Me.Label93.TabIndex = 55
         Me.Label93.Text = "Label93"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(728, 254)
+        Me.Label94.Location = New System.Drawing.Point(290, 306)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 53
+        Me.Label94.TabIndex = 56
         Me.Label94.Text = "Label94"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 281)
+        Me.ComboBox2.Location = New System.Drawing.Point(416, 306)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox2.TabIndex = 54
+        Me.ComboBox2.TabIndex = 57
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(164, 281)
+        Me.Label95.Location = New System.Drawing.Point(572, 306)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 55
+        Me.Label95.TabIndex = 58
         Me.Label95.Text = "Label95"
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(290, 281)
+        Me.Label96.Location = New System.Drawing.Point(698, 306)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
-        Me.Label96.TabIndex = 56
+        Me.Label96.TabIndex = 59
         Me.Label96.Text = "Label96"
         '
         'Label97
         '
-        Me.Label97.Location = New System.Drawing.Point(416, 281)
+        Me.Label97.Location = New System.Drawing.Point(824, 306)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
-        Me.Label97.TabIndex = 57
+        Me.Label97.TabIndex = 60
         Me.Label97.Text = "Label97"
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(542, 281)
+        Me.Label98.Location = New System.Drawing.Point(8, 333)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 58
+        Me.Label98.TabIndex = 61
         Me.Label98.Text = "Label98"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(668, 281)
+        Me.TextBox2.Location = New System.Drawing.Point(134, 333)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox2.TabIndex = 59
+        Me.TextBox2.TabIndex = 62
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(824, 281)
+        Me.TextBox1.Location = New System.Drawing.Point(290, 333)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox1.TabIndex = 60
+        Me.TextBox1.TabIndex = 63
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(8, 308)
+        Me.Label16.Location = New System.Drawing.Point(446, 333)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 61
+        Me.Label16.TabIndex = 64
         Me.Label16.Text = "Label16"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(134, 308)
+        Me.Label15.Location = New System.Drawing.Point(572, 333)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 62
+        Me.Label15.TabIndex = 65
         Me.Label15.Text = "Label15"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(260, 308)
+        Me.Label14.Location = New System.Drawing.Point(698, 333)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 63
+        Me.Label14.TabIndex = 66
         Me.Label14.Text = "Label14"
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(386, 308)
+        Me.Label13.Location = New System.Drawing.Point(824, 333)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
-        Me.Label13.TabIndex = 64
+        Me.Label13.TabIndex = 67
         Me.Label13.Text = "Label13"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(512, 308)
+        Me.Label12.Location = New System.Drawing.Point(8, 359)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
-        Me.Label12.TabIndex = 65
+        Me.Label12.TabIndex = 68
         Me.Label12.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(638, 308)
+        Me.Label11.Location = New System.Drawing.Point(134, 359)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
-        Me.Label11.TabIndex = 66
+        Me.Label11.TabIndex = 69
         Me.Label11.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(764, 308)
+        Me.Label10.Location = New System.Drawing.Point(260, 359)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 67
+        Me.Label10.TabIndex = 70
         Me.Label10.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 334)
+        Me.Label9.Location = New System.Drawing.Point(386, 359)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 68
+        Me.Label9.TabIndex = 71
         Me.Label9.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(134, 334)
+        Me.Label8.Location = New System.Drawing.Point(512, 359)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
-        Me.Label8.TabIndex = 69
+        Me.Label8.TabIndex = 72
         Me.Label8.Text = "Label8"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 334)
+        Me.Label7.Location = New System.Drawing.Point(638, 359)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
-        Me.Label7.TabIndex = 70
+        Me.Label7.TabIndex = 73
         Me.Label7.Text = "Label7"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(386, 334)
+        Me.Label6.Location = New System.Drawing.Point(764, 359)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
-        Me.Label6.TabIndex = 71
+        Me.Label6.TabIndex = 74
         Me.Label6.Text = "Label6"
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(512, 334)
+        Me.Label5.Location = New System.Drawing.Point(8, 385)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
-        Me.Label5.TabIndex = 72
+        Me.Label5.TabIndex = 75
         Me.Label5.Text = "Label5"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(638, 334)
+        Me.Label4.Location = New System.Drawing.Point(134, 385)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.TabIndex = 73
+        Me.Label4.TabIndex = 76
         Me.Label4.Text = "Label4"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(764, 334)
+        Me.Label3.Location = New System.Drawing.Point(260, 385)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.TabIndex = 74
+        Me.Label3.TabIndex = 77
         Me.Label3.Text = "Label3"
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 360)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 411)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
-        Me.DataGrid1.TabIndex = 75
+        Me.DataGrid1.TabIndex = 78
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 360)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 411)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox3.TabIndex = 76
+        Me.TextBox3.TabIndex = 79
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 566)
+        Me.Label17.Location = New System.Drawing.Point(8, 617)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 77
+        Me.Label17.TabIndex = 80
         Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 566)
+        Me.Label18.Location = New System.Drawing.Point(134, 617)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 78
+        Me.Label18.TabIndex = 81
         Me.Label18.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(260, 566)
+        Me.Label20.Location = New System.Drawing.Point(260, 617)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 79
+        Me.Label20.TabIndex = 82
         Me.Label20.Text = "Label20"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(386, 566)
+        Me.Label27.Location = New System.Drawing.Point(386, 617)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
-        Me.Label27.TabIndex = 80
+        Me.Label27.TabIndex = 83
         Me.Label27.Text = "Label27"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(512, 566)
+        Me.Label26.Location = New System.Drawing.Point(512, 617)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 81
+        Me.Label26.TabIndex = 84
         Me.Label26.Text = "Label26"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(638, 566)
+        Me.Label25.Location = New System.Drawing.Point(638, 617)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 82
+        Me.Label25.TabIndex = 85
         Me.Label25.Text = "Label25"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(764, 566)
+        Me.Label24.Location = New System.Drawing.Point(764, 617)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 83
+        Me.Label24.TabIndex = 86
         Me.Label24.Text = "Label24"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 592)
+        Me.Label21.Location = New System.Drawing.Point(8, 643)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 84
+        Me.Label21.TabIndex = 87
         Me.Label21.Text = "Label21"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(134, 592)
+        Me.Label22.Location = New System.Drawing.Point(134, 643)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 85
+        Me.Label22.TabIndex = 88
         Me.Label22.Text = "Label22"
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(774, 380)
+        Me.ListBox2.Location = New System.Drawing.Point(774, 431)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
-        Me.ListBox2.TabIndex = 86
+        Me.ListBox2.TabIndex = 89
         Me.ListBox2.Visible = False
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label30)
-        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(748, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox1.TabIndex = 87
+        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.TabIndex = 90
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Visible = False
         '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.TabIndex = 0
+        Me.Label28.Text = ""
+        '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 20)
+        Me.Label30.Location = New System.Drawing.Point(260, 643)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
-        Me.Label30.TabIndex = 0
+        Me.Label30.TabIndex = 91
         Me.Label30.Text = "Label30"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(134, 20)
+        Me.Label29.Location = New System.Drawing.Point(386, 643)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 1
+        Me.Label29.TabIndex = 92
         Me.Label29.Text = "Label29"
-        '
-        'Label28
-        '
-        Me.Label28.Location = New System.Drawing.Point(8, 46)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 2
-        Me.Label28.Text = ""
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Label36)
         Me.GroupBox2.Controls.Add(Me.TextBox4)
-        Me.GroupBox2.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
-        Me.GroupBox2.TabIndex = 88
+        Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox2.TabIndex = 93
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
         '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(8, 20)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 0
-        Me.Label36.Text = "Label36"
-        '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 20)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 1
+        Me.TextBox4.TabIndex = 0
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(260, 592)
+        Me.ListBox3.Location = New System.Drawing.Point(512, 643)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 89
+        Me.ListBox3.TabIndex = 94
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(466, 592)
+        Me.ComboBox1.Location = New System.Drawing.Point(718, 643)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox1.TabIndex = 90
+        Me.ComboBox1.TabIndex = 95
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(8, 744)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(120, 20)
+        Me.Label36.TabIndex = 96
+        Me.Label36.Text = "Label36"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(622, 592)
+        Me.Label35.Location = New System.Drawing.Point(134, 744)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 91
+        Me.Label35.TabIndex = 97
         Me.Label35.Text = "Label35"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(748, 592)
+        Me.Label34.Location = New System.Drawing.Point(260, 744)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 92
+        Me.Label34.TabIndex = 98
         Me.Label34.Text = "Label34"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(8, 693)
+        Me.TextBox5.Location = New System.Drawing.Point(386, 744)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox5.TabIndex = 93
+        Me.TextBox5.TabIndex = 99
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(164, 693)
+        Me.Label33.Location = New System.Drawing.Point(542, 744)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 94
+        Me.Label33.TabIndex = 100
         Me.Label33.Text = "Label33"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(290, 693)
+        Me.Label32.Location = New System.Drawing.Point(668, 744)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 95
+        Me.Label32.TabIndex = 101
         Me.Label32.Text = "Label32"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(416, 693)
+        Me.TextBox6.Location = New System.Drawing.Point(794, 744)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 96
+        Me.TextBox6.TabIndex = 102
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(572, 693)
+        Me.Label31.Location = New System.Drawing.Point(8, 770)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 97
+        Me.Label31.TabIndex = 103
         Me.Label31.Text = "Label31"
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Label43)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.GroupBox3.Controls.Add(Me.Label41)
         Me.GroupBox3.Controls.Add(Me.ListBox1)
-        Me.GroupBox3.Location = New System.Drawing.Point(574, 8)
+        Me.GroupBox3.Location = New System.Drawing.Point(180, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
-        Me.GroupBox3.TabIndex = 98
+        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.TabIndex = 104
         Me.GroupBox3.Text = "GroupBox3"
         Me.GroupBox3.Visible = False
         '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(8, 20)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 0
-        Me.Label43.Text = "Label43"
-        '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(134, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 20)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox10.TabIndex = 1
+        Me.TextBox10.TabIndex = 0
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(8, 46)
+        Me.Label41.Location = New System.Drawing.Point(164, 20)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 2
+        Me.Label41.TabIndex = 1
         Me.Label41.Text = "Label41"
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(134, 46)
+        Me.ListBox1.Location = New System.Drawing.Point(8, 46)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 3
+        Me.ListBox1.TabIndex = 2
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(134, 770)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 105
+        Me.Label43.Text = "Label43"
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(698, 693)
+        Me.Label42.Location = New System.Drawing.Point(260, 770)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 99
+        Me.Label42.TabIndex = 106
         Me.Label42.Text = "Label42"
         '
         'MainMenu1
@@ -1202,487 +1197,484 @@ Partial Class Form90
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(824, 693)
+        Me.Label37.Location = New System.Drawing.Point(386, 770)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 100
+        Me.Label37.TabIndex = 107
         Me.Label37.Text = "Label37"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(8, 719)
+        Me.Label38.Location = New System.Drawing.Point(512, 770)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 101
+        Me.Label38.TabIndex = 108
         Me.Label38.Text = "Label38"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(134, 719)
+        Me.Label1.Location = New System.Drawing.Point(638, 770)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.TabIndex = 102
+        Me.Label1.TabIndex = 109
         Me.Label1.Text = "Label1"
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Label23)
-        Me.GroupBox4.Location = New System.Drawing.Point(260, 719)
+        Me.GroupBox4.Location = New System.Drawing.Point(764, 770)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox4.TabIndex = 103
+        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.TabIndex = 110
         Me.GroupBox4.Text = "GroupBox4"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(8, 20)
+        Me.Label23.Location = New System.Drawing.Point(8, 836)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 0
+        Me.Label23.TabIndex = 111
         Me.Label23.Text = "Label23"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(402, 719)
+        Me.Label39.Location = New System.Drawing.Point(134, 836)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 104
+        Me.Label39.TabIndex = 112
         Me.Label39.Text = "Label39"
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(528, 719)
+        Me.Label40.Location = New System.Drawing.Point(260, 836)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 105
+        Me.Label40.TabIndex = 113
         Me.Label40.Text = "Label40"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(654, 719)
+        Me.Label44.Location = New System.Drawing.Point(386, 836)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 106
+        Me.Label44.TabIndex = 114
         Me.Label44.Text = "Label44"
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(780, 719)
+        Me.Label45.Location = New System.Drawing.Point(512, 836)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 107
+        Me.Label45.TabIndex = 115
         Me.Label45.Text = "Label45"
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(8, 773)
+        Me.Label46.Location = New System.Drawing.Point(638, 836)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 108
+        Me.Label46.TabIndex = 116
         Me.Label46.Text = "Label46"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(134, 773)
+        Me.Label47.Location = New System.Drawing.Point(764, 836)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 109
+        Me.Label47.TabIndex = 117
         Me.Label47.Text = "Label47"
         '
         'GroupBox5
         '
-        Me.GroupBox5.Controls.Add(Me.Label48)
         Me.GroupBox5.Controls.Add(Me.Label49)
-        Me.GroupBox5.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(478, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox5.TabIndex = 110
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.TabIndex = 118
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
         '
-        'Label48
-        '
-        Me.Label48.Location = New System.Drawing.Point(8, 20)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 0
-        Me.Label48.Text = "Label48"
-        '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(134, 20)
+        Me.Label49.Location = New System.Drawing.Point(8, 20)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 1
+        Me.Label49.TabIndex = 0
         Me.Label49.Text = ""
+        '
+        'Label48
+        '
+        Me.Label48.Location = New System.Drawing.Point(8, 862)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(120, 20)
+        Me.Label48.TabIndex = 119
+        Me.Label48.Text = "Label48"
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(260, 773)
+        Me.Label50.Location = New System.Drawing.Point(134, 862)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 111
+        Me.Label50.TabIndex = 120
         Me.Label50.Text = "Label50"
         '
         'GroupBox6
         '
-        Me.GroupBox6.Controls.Add(Me.Label2)
-        Me.GroupBox6.Controls.Add(Me.Label51)
-        Me.GroupBox6.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(620, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox6.TabIndex = 112
+        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.TabIndex = 121
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 20)
+        Me.Label2.Location = New System.Drawing.Point(260, 862)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.TabIndex = 0
+        Me.Label2.TabIndex = 122
         Me.Label2.Text = "Label2"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 20)
+        Me.Label51.Location = New System.Drawing.Point(386, 862)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 1
+        Me.Label51.TabIndex = 123
         Me.Label51.Text = "Label51"
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(386, 773)
+        Me.Label52.Location = New System.Drawing.Point(512, 862)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 113
+        Me.Label52.TabIndex = 124
         Me.Label52.Text = "Label52"
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(512, 773)
+        Me.Label53.Location = New System.Drawing.Point(638, 862)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 114
+        Me.Label53.TabIndex = 125
         Me.Label53.Text = "Label53"
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.Label54)
-        Me.GroupBox7.Controls.Add(Me.Label55)
-        Me.GroupBox7.Controls.Add(Me.Label58)
-        Me.GroupBox7.Location = New System.Drawing.Point(544, 8)
+        Me.GroupBox7.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 115
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 126
         Me.GroupBox7.Text = "GroupBox7"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 20)
+        Me.Label54.Location = New System.Drawing.Point(764, 862)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 0
+        Me.Label54.TabIndex = 127
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(134, 20)
+        Me.Label55.Location = New System.Drawing.Point(8, 888)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 1
+        Me.Label55.TabIndex = 128
         Me.Label55.Text = "Label55"
-        '
-        'Label58
-        '
-        Me.Label58.Location = New System.Drawing.Point(8, 46)
-        Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 2
-        Me.Label58.Text = "Label58"
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(638, 773)
+        Me.Label56.Location = New System.Drawing.Point(134, 888)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 116
+        Me.Label56.TabIndex = 129
         Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(764, 773)
+        Me.Label57.Location = New System.Drawing.Point(260, 888)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 117
+        Me.Label57.TabIndex = 130
         Me.Label57.Text = "Label57"
+        '
+        'Label58
+        '
+        Me.Label58.Location = New System.Drawing.Point(386, 888)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(120, 20)
+        Me.Label58.TabIndex = 131
+        Me.Label58.Text = "Label58"
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(8, 799)
+        Me.ListBox4.Location = New System.Drawing.Point(512, 888)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox4.TabIndex = 118
+        Me.ListBox4.TabIndex = 132
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(214, 799)
+        Me.ListBox5.Location = New System.Drawing.Point(718, 888)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 119
+        Me.ListBox5.TabIndex = 133
         '
         'GroupBox8
         '
-        Me.GroupBox8.Controls.Add(Me.Label59)
-        Me.GroupBox8.Controls.Add(Me.Label60)
-        Me.GroupBox8.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox8.TabIndex = 120
+        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.TabIndex = 134
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(8, 20)
+        Me.Label59.Location = New System.Drawing.Point(8, 989)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 0
+        Me.Label59.TabIndex = 135
         Me.Label59.Text = "Label59"
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 20)
+        Me.Label60.Location = New System.Drawing.Point(134, 989)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 1
+        Me.Label60.TabIndex = 136
         Me.Label60.Text = "Label60"
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(420, 799)
+        Me.Label61.Location = New System.Drawing.Point(260, 989)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 121
+        Me.Label61.TabIndex = 137
         Me.Label61.Text = "Label61"
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(546, 799)
+        Me.Label62.Location = New System.Drawing.Point(386, 989)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 122
+        Me.Label62.TabIndex = 138
         Me.Label62.Text = "Label62"
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(672, 799)
+        Me.ListBox6.Location = New System.Drawing.Point(512, 989)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 123
+        Me.ListBox6.TabIndex = 139
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(8, 900)
+        Me.ListBox7.Location = New System.Drawing.Point(718, 989)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 124
+        Me.ListBox7.TabIndex = 140
         '
         'GroupBox10
         '
-        Me.GroupBox10.Controls.Add(Me.Label72)
-        Me.GroupBox10.Controls.Add(Me.Label63)
-        Me.GroupBox10.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(262, 48)
-        Me.GroupBox10.TabIndex = 125
+        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.TabIndex = 141
         Me.GroupBox10.Text = "GroupBox10"
         Me.GroupBox10.Visible = False
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(8, 20)
+        Me.Label72.Location = New System.Drawing.Point(8, 1090)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 0
+        Me.Label72.TabIndex = 142
         Me.Label72.Text = "Label72"
-        '
-        'Label63
-        '
-        Me.Label63.Location = New System.Drawing.Point(134, 20)
-        Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(120, 20)
-        Me.Label63.TabIndex = 1
-        Me.Label63.Text = "Label63"
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(214, 900)
+        Me.Label68.Location = New System.Drawing.Point(134, 1090)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
-        Me.Label68.TabIndex = 126
+        Me.Label68.TabIndex = 143
         Me.Label68.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(340, 900)
+        Me.Label69.Location = New System.Drawing.Point(260, 1090)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 127
+        Me.Label69.TabIndex = 144
         Me.Label69.Text = ""
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(466, 900)
+        Me.Label70.Location = New System.Drawing.Point(386, 1090)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
-        Me.Label70.TabIndex = 128
+        Me.Label70.TabIndex = 145
         Me.Label70.Text = ""
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(592, 900)
+        Me.Label71.Location = New System.Drawing.Point(512, 1090)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
-        Me.Label71.TabIndex = 129
+        Me.Label71.TabIndex = 146
         Me.Label71.Text = ""
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(718, 900)
+        Me.Label66.Location = New System.Drawing.Point(638, 1090)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
-        Me.Label66.TabIndex = 130
+        Me.Label66.TabIndex = 147
         Me.Label66.Text = "Label66"
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(844, 900)
+        Me.Label67.Location = New System.Drawing.Point(764, 1090)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
-        Me.Label67.TabIndex = 131
+        Me.Label67.TabIndex = 148
         Me.Label67.Text = "Label67"
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(8, 1001)
+        Me.Label65.Location = New System.Drawing.Point(8, 1116)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
-        Me.Label65.TabIndex = 132
+        Me.Label65.TabIndex = 149
         Me.Label65.Text = "Label65"
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(134, 1001)
+        Me.Label64.Location = New System.Drawing.Point(134, 1116)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
-        Me.Label64.TabIndex = 133
+        Me.Label64.TabIndex = 150
         Me.Label64.Text = "Label64"
+        '
+        'Label63
+        '
+        Me.Label63.Location = New System.Drawing.Point(260, 1116)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(120, 20)
+        Me.Label63.TabIndex = 151
+        Me.Label63.Text = "Label63"
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(260, 1001)
+        Me.Label73.Location = New System.Drawing.Point(386, 1116)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
-        Me.Label73.TabIndex = 134
+        Me.Label73.TabIndex = 152
         Me.Label73.Text = ""
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(386, 1001)
+        Me.Label74.Location = New System.Drawing.Point(512, 1116)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
-        Me.Label74.TabIndex = 135
+        Me.Label74.TabIndex = 153
         Me.Label74.Text = ""
         '
         'ListBox8
         '
-        Me.ListBox8.Location = New System.Drawing.Point(512, 1001)
+        Me.ListBox8.Location = New System.Drawing.Point(638, 1116)
         Me.ListBox8.Name = "ListBox8"
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox8.TabIndex = 136
+        Me.ListBox8.TabIndex = 154
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(718, 1001)
+        Me.Button1.Location = New System.Drawing.Point(844, 1116)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 137
+        Me.Button1.TabIndex = 155
         Me.Button1.Text = "Button1"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(824, 1001)
+        Me.Button2.Location = New System.Drawing.Point(8, 1217)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
-        Me.Button2.TabIndex = 138
+        Me.Button2.TabIndex = 156
         Me.Button2.Text = "Button2"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(8, 1102)
+        Me.Button3.Location = New System.Drawing.Point(114, 1217)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 139
+        Me.Button3.TabIndex = 157
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(114, 1102)
+        Me.Button4.Location = New System.Drawing.Point(220, 1217)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 140
+        Me.Button4.TabIndex = 158
         Me.Button4.Text = "Button4"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(220, 1102)
+        Me.Button5.Location = New System.Drawing.Point(326, 1217)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 141
+        Me.Button5.TabIndex = 159
         Me.Button5.Text = "Button5"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(326, 1102)
+        Me.Button6.Location = New System.Drawing.Point(432, 1217)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 142
+        Me.Button6.TabIndex = 160
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(432, 1102)
+        Me.Button7.Location = New System.Drawing.Point(538, 1217)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 143
+        Me.Button7.TabIndex = 161
         Me.Button7.Text = "Button7"
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(538, 1102)
+        Me.Button8.Location = New System.Drawing.Point(644, 1217)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 144
+        Me.Button8.TabIndex = 162
         Me.Button8.Text = "Button8"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(644, 1102)
+        Me.Button9.Location = New System.Drawing.Point(750, 1217)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 145
+        Me.Button9.TabIndex = 163
         Me.Button9.Text = "Button9"
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(750, 1102)
+        Me.Button10.Location = New System.Drawing.Point(856, 1217)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
-        Me.Button10.TabIndex = 146
+        Me.Button10.TabIndex = 164
         Me.Button10.Text = "Button10"
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem03, Me.ToolStripMenuItem02, Me.ToolStripMenuItem01, Me.ToolStripMenuItem04, Me.ToolStripMenuItem3})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
+        Me.MenuStrip1.TabIndex = 165
         '
         'ToolStripMenuItem03
         '
@@ -1711,10 +1703,10 @@ Partial Class Form90
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(8, 1134)
+        Me.ComboBox6.Location = New System.Drawing.Point(8, 1249)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox6.TabIndex = 147
+        Me.ComboBox6.TabIndex = 166
         '
         'ToolTip1
         '
@@ -1759,8 +1751,11 @@ Partial Class Form90
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
+        Me.Controls.Add(Me.Label81)
         Me.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label82)
+        Me.Controls.Add(Me.Label84)
+        Me.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
         Me.Controls.Add(Me.Label86)
         Me.Controls.Add(Me.Button21)
@@ -1823,8 +1818,11 @@ Partial Class Form90
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.TextBox5)
@@ -1832,28 +1830,39 @@ Partial Class Form90
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label39)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.Label47)
+        Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label50)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
+        Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label55)
         Me.Controls.Add(Me.Label56)
         Me.Controls.Add(Me.Label57)
+        Me.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
+        Me.Controls.Add(Me.Label59)
+        Me.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
+        Me.Controls.Add(Me.Label72)
         Me.Controls.Add(Me.Label68)
         Me.Controls.Add(Me.Label69)
         Me.Controls.Add(Me.Label70)
@@ -1862,6 +1871,7 @@ Partial Class Form90
         Me.Controls.Add(Me.Label67)
         Me.Controls.Add(Me.Label65)
         Me.Controls.Add(Me.Label64)
+        Me.Controls.Add(Me.Label63)
         Me.Controls.Add(Me.Label73)
         Me.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox8)
@@ -1876,9 +1886,13 @@ Partial Class Form90
         Me.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.ComboBox6)
+        Me.Controls.Add(Me.MenuStrip1)
         Me.Menu = Me.MainMenu1
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Form90"
         Me.Text = "سند قبض قسط"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
         Me.GroupBox10.ResumeLayout(False)
         Me.GroupBox10.PerformLayout()
         Me.GroupBox8.ResumeLayout(False)
@@ -1912,6 +1926,7 @@ Partial Class Form90
 
     End Sub
 
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents ToolStripMenuItem03 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem02 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem01 As System.Windows.Forms.ToolStripMenuItem

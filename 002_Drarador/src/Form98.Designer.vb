@@ -35,15 +35,10 @@ Partial Class Form98
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
-        Me.Label25 = New System.Windows.Forms.Label()
-        Me.Label24 = New System.Windows.Forms.Label()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.Label30 = New System.Windows.Forms.Label()
-        Me.Label31 = New System.Windows.Forms.Label()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
         Me.Label33 = New System.Windows.Forms.Label()
-        Me.Label34 = New System.Windows.Forms.Label()
-        Me.Label35 = New System.Windows.Forms.Label()
         Me.ListBox3 = New System.Windows.Forms.ListBox()
         Me.ListBox4 = New System.Windows.Forms.ListBox()
         Me.ListBox5 = New System.Windows.Forms.ListBox()
@@ -54,12 +49,8 @@ Partial Class Form98
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Label37 = New System.Windows.Forms.Label()
-        Me.Label40 = New System.Windows.Forms.Label()
-        Me.Label38 = New System.Windows.Forms.Label()
-        Me.Label39 = New System.Windows.Forms.Label()
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Label47 = New System.Windows.Forms.Label()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
@@ -71,9 +62,9 @@ Partial Class Form98
         Me.Label52 = New System.Windows.Forms.Label()
         Me.Label53 = New System.Windows.Forms.Label()
         Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.Label56 = New System.Windows.Forms.Label()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.Label55 = New System.Windows.Forms.Label()
-        Me.Label56 = New System.Windows.Forms.Label()
         Me.Label57 = New System.Windows.Forms.Label()
         Me.Button18 = New System.Windows.Forms.Button()
         Me.Button17 = New System.Windows.Forms.Button()
@@ -99,28 +90,37 @@ Partial Class Form98
         Me.MenuItem5 = New System.Windows.Forms.MenuItem()
         Me.MenuItem6 = New System.Windows.Forms.MenuItem()
         Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
         Me.ListBox6 = New System.Windows.Forms.ListBox()
         Me.ListBox7 = New System.Windows.Forms.ListBox()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.Label31 = New System.Windows.Forms.Label()
         Me.Label28 = New System.Windows.Forms.Label()
-        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label40 = New System.Windows.Forms.Label()
         Me.Label44 = New System.Windows.Forms.Label()
-        Me.Label21 = New System.Windows.Forms.Label()
-        Me.Label43 = New System.Windows.Forms.Label()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
         Me.Label22 = New System.Windows.Forms.Label()
         Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label24 = New System.Windows.Forms.Label()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
         Me.Label32 = New System.Windows.Forms.Label()
         Me.Label36 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label39 = New System.Windows.Forms.Label()
         Me.Label41 = New System.Windows.Forms.Label()
+        Me.Label43 = New System.Windows.Forms.Label()
         Me.Label45 = New System.Windows.Forms.Label()
         Me.GroupBox9 = New System.Windows.Forms.GroupBox()
-        Me.Label49 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Label47 = New System.Windows.Forms.Label()
         Me.Label48 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
         Me.Label51 = New System.Windows.Forms.Label()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
@@ -230,11 +230,9 @@ Partial Class Form98
         '
         Me.GroupBox2.Controls.Add(Me.TextBox5)
         Me.GroupBox2.Controls.Add(Me.ListBox1)
-        Me.GroupBox2.Controls.Add(Me.Label25)
-        Me.GroupBox2.Controls.Add(Me.Label24)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(342, 175)
+        Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox2.TabIndex = 9
         Me.GroupBox2.Text = "GroupBox2"
         Me.GroupBox2.Visible = False
@@ -253,29 +251,12 @@ Partial Class Form98
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
         Me.ListBox1.TabIndex = 1
         '
-        'Label25
-        '
-        Me.Label25.Location = New System.Drawing.Point(214, 46)
-        Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(120, 20)
-        Me.Label25.TabIndex = 2
-        Me.Label25.Text = "Label25"
-        '
-        'Label24
-        '
-        Me.Label24.Location = New System.Drawing.Point(8, 147)
-        Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(120, 20)
-        Me.Label24.TabIndex = 3
-        Me.Label24.Text = "Label24"
-        '
         'GroupBox4
         '
         Me.GroupBox4.Controls.Add(Me.Label30)
-        Me.GroupBox4.Controls.Add(Me.Label31)
-        Me.GroupBox4.Location = New System.Drawing.Point(356, 8)
+        Me.GroupBox4.Location = New System.Drawing.Point(230, 8)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(262, 48)
+        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 10
         Me.GroupBox4.Text = "GroupBox4"
         Me.GroupBox4.Visible = False
@@ -288,22 +269,12 @@ Partial Class Form98
         Me.Label30.TabIndex = 0
         Me.Label30.Text = ""
         '
-        'Label31
-        '
-        Me.Label31.Location = New System.Drawing.Point(134, 20)
-        Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(120, 20)
-        Me.Label31.TabIndex = 1
-        Me.Label31.Text = "Label31"
-        '
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.Label33)
-        Me.GroupBox5.Controls.Add(Me.Label34)
-        Me.GroupBox5.Controls.Add(Me.Label35)
-        Me.GroupBox5.Location = New System.Drawing.Point(624, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(372, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(262, 74)
+        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 11
         Me.GroupBox5.Text = "GroupBox5"
         Me.GroupBox5.Visible = False
@@ -315,22 +286,6 @@ Partial Class Form98
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 0
         Me.Label33.Text = "Label33"
-        '
-        'Label34
-        '
-        Me.Label34.Location = New System.Drawing.Point(134, 20)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 1
-        Me.Label34.Text = "Label34"
-        '
-        'Label35
-        '
-        Me.Label35.Location = New System.Drawing.Point(8, 46)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 2
-        Me.Label35.Text = "Label35"
         '
         'ListBox3
         '
@@ -371,7 +326,7 @@ Partial Class Form98
         '
         'GroupBox10
         '
-        Me.GroupBox10.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(514, 8)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 17
@@ -396,12 +351,9 @@ Partial Class Form98
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.Label37)
-        Me.GroupBox6.Controls.Add(Me.Label40)
-        Me.GroupBox6.Controls.Add(Me.Label38)
-        Me.GroupBox6.Controls.Add(Me.Label39)
-        Me.GroupBox6.Location = New System.Drawing.Point(214, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(720, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(262, 74)
+        Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox6.TabIndex = 20
         Me.GroupBox6.Text = "GroupBox6"
         Me.GroupBox6.Visible = False
@@ -414,37 +366,12 @@ Partial Class Form98
         Me.Label37.TabIndex = 0
         Me.Label37.Text = "Label37"
         '
-        'Label40
-        '
-        Me.Label40.Location = New System.Drawing.Point(134, 20)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 1
-        Me.Label40.Text = "Label40"
-        '
-        'Label38
-        '
-        Me.Label38.Location = New System.Drawing.Point(8, 46)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 2
-        Me.Label38.Text = "Label38"
-        '
-        'Label39
-        '
-        Me.Label39.Location = New System.Drawing.Point(134, 46)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 3
-        Me.Label39.Text = "Label39"
-        '
         'GroupBox8
         '
         Me.GroupBox8.Controls.Add(Me.Button2)
-        Me.GroupBox8.Controls.Add(Me.Label47)
-        Me.GroupBox8.Location = New System.Drawing.Point(482, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(862, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 21
         Me.GroupBox8.Text = "GroupBox8"
         Me.GroupBox8.Visible = False
@@ -456,14 +383,6 @@ Partial Class Form98
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
-        '
-        'Label47
-        '
-        Me.Label47.Location = New System.Drawing.Point(114, 20)
-        Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 1
-        Me.Label47.Text = "Label47"
         '
         'Button5
         '
@@ -482,7 +401,7 @@ Partial Class Form98
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(638, 738)
+        Me.ListBox2.Location = New System.Drawing.Point(8, 896)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 24
@@ -545,154 +464,152 @@ Partial Class Form98
         '
         'GroupBox11
         '
-        Me.GroupBox11.Controls.Add(Me.Label54)
-        Me.GroupBox11.Controls.Add(Me.Label55)
         Me.GroupBox11.Controls.Add(Me.Label56)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(262, 74)
+        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox11.TabIndex = 32
         Me.GroupBox11.Text = "GroupBox11"
         Me.GroupBox11.Visible = False
         '
+        'Label56
+        '
+        Me.Label56.Location = New System.Drawing.Point(8, 20)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.TabIndex = 0
+        Me.Label56.Text = "Label56"
+        '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 20)
+        Me.Label54.Location = New System.Drawing.Point(8, 468)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
-        Me.Label54.TabIndex = 0
+        Me.Label54.TabIndex = 33
         Me.Label54.Text = "Label54"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(134, 20)
+        Me.Label55.Location = New System.Drawing.Point(134, 468)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
-        Me.Label55.TabIndex = 1
+        Me.Label55.TabIndex = 34
         Me.Label55.Text = "Label55"
-        '
-        'Label56
-        '
-        Me.Label56.Location = New System.Drawing.Point(8, 46)
-        Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
-        Me.Label56.TabIndex = 2
-        Me.Label56.Text = "Label56"
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(8, 468)
+        Me.Label57.Location = New System.Drawing.Point(260, 468)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
-        Me.Label57.TabIndex = 33
+        Me.Label57.TabIndex = 35
         Me.Label57.Text = "Label57"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(134, 468)
+        Me.Button18.Location = New System.Drawing.Point(386, 468)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 34
+        Me.Button18.TabIndex = 36
         Me.Button18.Text = "Button18"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(240, 468)
+        Me.Button17.Location = New System.Drawing.Point(492, 468)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 35
+        Me.Button17.TabIndex = 37
         Me.Button17.Text = "Button17"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(346, 468)
+        Me.Label10.Location = New System.Drawing.Point(598, 468)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
-        Me.Label10.TabIndex = 36
+        Me.Label10.TabIndex = 38
         Me.Label10.Text = "Label10"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(472, 468)
+        Me.TextBox7.Location = New System.Drawing.Point(724, 468)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox7.TabIndex = 37
+        Me.TextBox7.TabIndex = 39
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(628, 468)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 500)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 38
+        Me.DateTimePicker1.TabIndex = 40
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(784, 468)
+        Me.Label58.Location = New System.Drawing.Point(164, 500)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
-        Me.Label58.TabIndex = 39
+        Me.Label58.TabIndex = 41
         Me.Label58.Text = ""
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(8, 500)
+        Me.Label59.Location = New System.Drawing.Point(290, 500)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
-        Me.Label59.TabIndex = 40
+        Me.Label59.TabIndex = 42
         Me.Label59.Text = ""
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 500)
+        Me.Label60.Location = New System.Drawing.Point(416, 500)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
-        Me.Label60.TabIndex = 41
+        Me.Label60.TabIndex = 43
         Me.Label60.Text = "Label60"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(260, 500)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(542, 500)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 42
+        Me.DateTimePicker2.TabIndex = 44
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(416, 500)
+        Me.TextBox6.Location = New System.Drawing.Point(698, 500)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 43
+        Me.TextBox6.TabIndex = 45
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(572, 500)
+        Me.Label61.Location = New System.Drawing.Point(854, 500)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 44
+        Me.Label61.TabIndex = 46
         Me.Label61.Text = "Label61"
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(698, 500)
+        Me.ComboBox5.Location = New System.Drawing.Point(8, 526)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox5.TabIndex = 45
+        Me.ComboBox5.TabIndex = 47
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(854, 500)
+        Me.Label62.Location = New System.Drawing.Point(164, 526)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
-        Me.Label62.TabIndex = 46
+        Me.Label62.TabIndex = 48
         Me.Label62.Text = "Label62"
         '
         'GroupBox13
         '
         Me.GroupBox13.Controls.Add(Me.ListBox9)
-        Me.GroupBox13.Location = New System.Drawing.Point(276, 8)
+        Me.GroupBox13.Location = New System.Drawing.Point(150, 8)
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(216, 123)
-        Me.GroupBox13.TabIndex = 47
+        Me.GroupBox13.TabIndex = 49
         Me.GroupBox13.Text = "GroupBox13"
         Me.GroupBox13.Visible = False
         '
@@ -744,342 +661,409 @@ Partial Class Form98
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(8, 527)
+        Me.Label14.Location = New System.Drawing.Point(290, 526)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 48
+        Me.Label14.TabIndex = 50
         Me.Label14.Text = "Label14"
+        '
+        'Label25
+        '
+        Me.Label25.Location = New System.Drawing.Point(416, 526)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(120, 20)
+        Me.Label25.TabIndex = 51
+        Me.Label25.Text = "Label25"
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(542, 526)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(120, 20)
+        Me.Label34.TabIndex = 52
+        Me.Label34.Text = "Label34"
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(134, 527)
+        Me.ListBox6.Location = New System.Drawing.Point(668, 526)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 49
+        Me.ListBox6.TabIndex = 53
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(340, 527)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 627)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 50
+        Me.ListBox7.TabIndex = 54
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(546, 527)
+        Me.PictureBox2.Location = New System.Drawing.Point(214, 627)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox2.TabIndex = 51
+        Me.PictureBox2.TabIndex = 55
         '
-        'GroupBox3
+        'Label31
         '
-        Me.GroupBox3.Controls.Add(Me.Label28)
-        Me.GroupBox3.Location = New System.Drawing.Point(652, 527)
-        Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox3.TabIndex = 52
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.Label31.Location = New System.Drawing.Point(320, 627)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(120, 20)
+        Me.Label31.TabIndex = 56
+        Me.Label31.Text = "Label31"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 20)
+        Me.Label28.Location = New System.Drawing.Point(446, 627)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
-        Me.Label28.TabIndex = 0
+        Me.Label28.TabIndex = 57
         Me.Label28.Text = "Label28"
         '
-        'GroupBox7
+        'GroupBox3
         '
-        Me.GroupBox7.Controls.Add(Me.Label44)
-        Me.GroupBox7.Controls.Add(Me.Label21)
-        Me.GroupBox7.Controls.Add(Me.Label43)
-        Me.GroupBox7.Location = New System.Drawing.Point(498, 8)
-        Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(262, 74)
-        Me.GroupBox7.TabIndex = 53
-        Me.GroupBox7.Text = "GroupBox7"
-        Me.GroupBox7.Visible = False
+        Me.GroupBox3.Location = New System.Drawing.Point(572, 627)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox3.TabIndex = 58
+        Me.GroupBox3.Text = "GroupBox3"
+        '
+        'Label35
+        '
+        Me.Label35.Location = New System.Drawing.Point(778, 627)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(120, 20)
+        Me.Label35.TabIndex = 59
+        Me.Label35.Text = "Label35"
+        '
+        'Label40
+        '
+        Me.Label40.Location = New System.Drawing.Point(8, 728)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(120, 20)
+        Me.Label40.TabIndex = 60
+        Me.Label40.Text = "Label40"
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(8, 20)
+        Me.Label44.Location = New System.Drawing.Point(134, 728)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
-        Me.Label44.TabIndex = 0
+        Me.Label44.TabIndex = 61
         Me.Label44.Text = "Label44"
         '
-        'Label21
+        'GroupBox7
         '
-        Me.Label21.Location = New System.Drawing.Point(134, 20)
-        Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(120, 20)
-        Me.Label21.TabIndex = 1
-        Me.Label21.Text = "Label21"
-        '
-        'Label43
-        '
-        Me.Label43.Location = New System.Drawing.Point(8, 46)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(120, 20)
-        Me.Label43.TabIndex = 2
-        Me.Label43.Text = "Label43"
+        Me.GroupBox7.Location = New System.Drawing.Point(372, 8)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.TabIndex = 62
+        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Visible = False
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(794, 527)
+        Me.Label20.Location = New System.Drawing.Point(260, 728)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
-        Me.Label20.TabIndex = 54
+        Me.Label20.TabIndex = 63
         Me.Label20.Text = "Label20"
+        '
+        'Label21
+        '
+        Me.Label21.Location = New System.Drawing.Point(386, 728)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(120, 20)
+        Me.Label21.TabIndex = 64
+        Me.Label21.Text = "Label21"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(8, 628)
+        Me.Label22.Location = New System.Drawing.Point(512, 728)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
-        Me.Label22.TabIndex = 55
+        Me.Label22.TabIndex = 65
         Me.Label22.Text = "Label22"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(134, 628)
+        Me.Label23.Location = New System.Drawing.Point(638, 728)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 56
+        Me.Label23.TabIndex = 66
         Me.Label23.Text = "Label23"
+        '
+        'Label24
+        '
+        Me.Label24.Location = New System.Drawing.Point(764, 728)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(120, 20)
+        Me.Label24.TabIndex = 67
+        Me.Label24.Text = "Label24"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(260, 628)
+        Me.Label26.Location = New System.Drawing.Point(8, 754)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 57
+        Me.Label26.TabIndex = 68
         Me.Label26.Text = "Label26"
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(386, 628)
+        Me.Label29.Location = New System.Drawing.Point(134, 754)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
-        Me.Label29.TabIndex = 58
+        Me.Label29.TabIndex = 69
         Me.Label29.Text = "Label29"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(512, 628)
+        Me.Label32.Location = New System.Drawing.Point(260, 754)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 59
+        Me.Label32.TabIndex = 70
         Me.Label32.Text = "Label32"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(638, 628)
+        Me.Label36.Location = New System.Drawing.Point(386, 754)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 60
+        Me.Label36.TabIndex = 71
         Me.Label36.Text = "Label36"
+        '
+        'Label38
+        '
+        Me.Label38.Location = New System.Drawing.Point(512, 754)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(120, 20)
+        Me.Label38.TabIndex = 72
+        Me.Label38.Text = "Label38"
+        '
+        'Label39
+        '
+        Me.Label39.Location = New System.Drawing.Point(638, 754)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(120, 20)
+        Me.Label39.TabIndex = 73
+        Me.Label39.Text = "Label39"
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(764, 628)
+        Me.Label41.Location = New System.Drawing.Point(764, 754)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 61
+        Me.Label41.TabIndex = 74
         Me.Label41.Text = "Label41"
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(8, 780)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(120, 20)
+        Me.Label43.TabIndex = 75
+        Me.Label43.Text = "Label43"
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(8, 654)
+        Me.Label45.Location = New System.Drawing.Point(134, 780)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
-        Me.Label45.TabIndex = 62
+        Me.Label45.TabIndex = 76
         Me.Label45.Text = "Label45"
         '
         'GroupBox9
         '
-        Me.GroupBox9.Controls.Add(Me.Label49)
-        Me.GroupBox9.Location = New System.Drawing.Point(766, 8)
+        Me.GroupBox9.Location = New System.Drawing.Point(578, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(136, 48)
-        Me.GroupBox9.TabIndex = 63
+        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.TabIndex = 77
         Me.GroupBox9.Text = "GroupBox9"
         Me.GroupBox9.Visible = False
         '
-        'Label49
-        '
-        Me.Label49.Location = New System.Drawing.Point(8, 20)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(120, 20)
-        Me.Label49.TabIndex = 0
-        Me.Label49.Text = "Label49"
-        '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(134, 654)
+        Me.Button1.Location = New System.Drawing.Point(260, 780)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 64
+        Me.Button1.TabIndex = 78
         Me.Button1.Text = "Button1"
+        '
+        'Label47
+        '
+        Me.Label47.Location = New System.Drawing.Point(366, 780)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Size = New System.Drawing.Size(120, 20)
+        Me.Label47.TabIndex = 79
+        Me.Label47.Text = "Label47"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(240, 654)
+        Me.Label48.Location = New System.Drawing.Point(492, 780)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
-        Me.Label48.TabIndex = 65
+        Me.Label48.TabIndex = 80
         Me.Label48.Text = "Label48"
+        '
+        'Label49
+        '
+        Me.Label49.Location = New System.Drawing.Point(618, 780)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(120, 20)
+        Me.Label49.TabIndex = 81
+        Me.Label49.Text = "Label49"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(366, 654)
+        Me.Label51.Location = New System.Drawing.Point(744, 780)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 66
+        Me.Label51.TabIndex = 82
         Me.Label51.Text = "Label51"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(492, 654)
+        Me.Button3.Location = New System.Drawing.Point(870, 780)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
-        Me.Button3.TabIndex = 67
+        Me.Button3.TabIndex = 83
         Me.Button3.Text = "Button3"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(598, 654)
+        Me.Button4.Location = New System.Drawing.Point(8, 812)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
-        Me.Button4.TabIndex = 68
+        Me.Button4.TabIndex = 84
         Me.Button4.Text = "Button4"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(704, 654)
+        Me.Button6.Location = New System.Drawing.Point(114, 812)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
-        Me.Button6.TabIndex = 69
+        Me.Button6.TabIndex = 85
         Me.Button6.Text = "Button6"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(810, 654)
+        Me.Button7.Location = New System.Drawing.Point(220, 812)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
-        Me.Button7.TabIndex = 70
+        Me.Button7.TabIndex = 86
         Me.Button7.Text = "Button7"
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(8, 686)
+        Me.Button9.Location = New System.Drawing.Point(326, 812)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
-        Me.Button9.TabIndex = 71
+        Me.Button9.TabIndex = 87
         Me.Button9.Text = "Button9"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(114, 686)
+        Me.Button11.Location = New System.Drawing.Point(432, 812)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
-        Me.Button11.TabIndex = 72
+        Me.Button11.TabIndex = 88
         Me.Button11.Text = "Button11"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(220, 686)
+        Me.Button12.Location = New System.Drawing.Point(538, 812)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
-        Me.Button12.TabIndex = 73
+        Me.Button12.TabIndex = 89
         Me.Button12.Text = "Button12"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(326, 686)
+        Me.Button13.Location = New System.Drawing.Point(644, 812)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
-        Me.Button13.TabIndex = 74
+        Me.Button13.TabIndex = 90
         Me.Button13.Text = "Button13"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(432, 686)
+        Me.Button14.Location = New System.Drawing.Point(750, 812)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 75
+        Me.Button14.TabIndex = 91
         Me.Button14.Text = "Button14"
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(538, 686)
+        Me.Button15.Location = New System.Drawing.Point(856, 812)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
-        Me.Button15.TabIndex = 76
+        Me.Button15.TabIndex = 92
         Me.Button15.Text = "Button15"
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(644, 686)
+        Me.Button16.Location = New System.Drawing.Point(8, 844)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 77
+        Me.Button16.TabIndex = 93
         Me.Button16.Text = "Button16"
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(750, 686)
+        Me.Label76.Location = New System.Drawing.Point(114, 844)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
-        Me.Label76.TabIndex = 78
+        Me.Label76.TabIndex = 94
         Me.Label76.Text = "Label76"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(8, 718)
+        Me.Label15.Location = New System.Drawing.Point(240, 844)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 79
+        Me.Label15.TabIndex = 95
         Me.Label15.Text = "Label15"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(134, 718)
+        Me.Label16.Location = New System.Drawing.Point(366, 844)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 80
+        Me.Label16.TabIndex = 96
         Me.Label16.Text = "Label16"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(260, 718)
+        Me.Label17.Location = New System.Drawing.Point(492, 844)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 81
+        Me.Label17.TabIndex = 97
         Me.Label17.Text = "Label17"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(386, 718)
+        Me.Label18.Location = New System.Drawing.Point(618, 844)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
-        Me.Label18.TabIndex = 82
+        Me.Label18.TabIndex = 98
         Me.Label18.Text = "Label18"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(512, 718)
+        Me.Label19.Location = New System.Drawing.Point(744, 844)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
-        Me.Label19.TabIndex = 83
+        Me.Label19.TabIndex = 99
         Me.Label19.Text = "Label19"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(638, 718)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 876)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 84
+        Me.TextBox4.TabIndex = 100
         '
         'ToolTip1
         '
@@ -1126,6 +1110,8 @@ Partial Class Form98
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
+        Me.Controls.Add(Me.Label54)
+        Me.Controls.Add(Me.Label55)
         Me.Controls.Add(Me.Label57)
         Me.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.Button17)
@@ -1141,21 +1127,35 @@ Partial Class Form98
         Me.Controls.Add(Me.ComboBox5)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Label25)
+        Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Label28)
         Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.Label35)
+        Me.Controls.Add(Me.Label40)
+        Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.Label22)
         Me.Controls.Add(Me.Label23)
+        Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label26)
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label36)
+        Me.Controls.Add(Me.Label38)
+        Me.Controls.Add(Me.Label39)
         Me.Controls.Add(Me.Label41)
+        Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
+        Me.Controls.Add(Me.Label49)
         Me.Controls.Add(Me.Label51)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)

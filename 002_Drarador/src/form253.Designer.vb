@@ -313,7 +313,6 @@ Partial Class form253
         Me.CheckBox6 = New System.Windows.Forms.CheckBox()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn43 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn44 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -352,6 +351,7 @@ Partial Class form253
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label74 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.Label32 = New System.Windows.Forms.Label()
         Me.ComboBox15 = New System.Windows.Forms.ComboBox()
@@ -2184,10 +2184,9 @@ Partial Class form253
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.Button2)
-        Me.Panel3.Controls.Add(Me.Button1)
         Me.Panel3.Location = New System.Drawing.Point(336, 83)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(218, 38)
+        Me.Panel3.Size = New System.Drawing.Size(112, 38)
         Me.Panel3.TabIndex = 126
         Me.Panel3.Visible = False
         '
@@ -2198,14 +2197,6 @@ Partial Class form253
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
         Me.Button2.Text = "Button2"
-        '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(112, 6)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
         '
         'DataGridView2
         '
@@ -2433,126 +2424,134 @@ Partial Class form253
         Me.Label74.TabIndex = 138
         Me.Label74.Text = "Label74"
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(406, 1812)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.TabIndex = 139
+        Me.Button1.Text = "Button1"
+        '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(406, 1812)
+        Me.Label40.Location = New System.Drawing.Point(512, 1812)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 139
+        Me.Label40.TabIndex = 140
         Me.Label40.Text = "Label40"
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(532, 1812)
+        Me.Label32.Location = New System.Drawing.Point(638, 1812)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 140
+        Me.Label32.TabIndex = 141
         Me.Label32.Text = "Label32"
         '
         'ComboBox15
         '
-        Me.ComboBox15.Location = New System.Drawing.Point(658, 1812)
+        Me.ComboBox15.Location = New System.Drawing.Point(764, 1812)
         Me.ComboBox15.Name = "ComboBox15"
         Me.ComboBox15.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox15.TabIndex = 141
+        Me.ComboBox15.TabIndex = 142
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(814, 1812)
+        Me.Label15.Location = New System.Drawing.Point(8, 1844)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
-        Me.Label15.TabIndex = 142
+        Me.Label15.TabIndex = 143
         Me.Label15.Text = "Label15"
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(8, 1839)
+        Me.Label94.Location = New System.Drawing.Point(134, 1844)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
-        Me.Label94.TabIndex = 143
+        Me.Label94.TabIndex = 144
         Me.Label94.Text = "Label94"
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(134, 1839)
+        Me.TextBox28.Location = New System.Drawing.Point(260, 1844)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox28.TabIndex = 144
+        Me.TextBox28.TabIndex = 145
         '
         'ComboBox21
         '
         Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات", "مبيعات ضريبية الى منشأة", "مبيعات ضريبية الى فرد"})
-        Me.ComboBox21.Location = New System.Drawing.Point(290, 1839)
+        Me.ComboBox21.Location = New System.Drawing.Point(416, 1844)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox21.TabIndex = 145
+        Me.ComboBox21.TabIndex = 146
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(446, 1839)
+        Me.Label16.Location = New System.Drawing.Point(572, 1844)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
-        Me.Label16.TabIndex = 146
+        Me.Label16.TabIndex = 147
         Me.Label16.Text = "Label16"
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(572, 1839)
+        Me.TextBox30.Location = New System.Drawing.Point(698, 1844)
         Me.TextBox30.Name = "TextBox30"
         Me.TextBox30.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox30.TabIndex = 147
+        Me.TextBox30.TabIndex = 148
         '
         'TextBox37
         '
-        Me.TextBox37.Location = New System.Drawing.Point(728, 1839)
+        Me.TextBox37.Location = New System.Drawing.Point(8, 1871)
         Me.TextBox37.Name = "TextBox37"
         Me.TextBox37.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox37.TabIndex = 148
+        Me.TextBox37.TabIndex = 149
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(8, 1866)
+        Me.Label95.Location = New System.Drawing.Point(164, 1871)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
-        Me.Label95.TabIndex = 149
+        Me.Label95.TabIndex = 150
         Me.Label95.Text = ""
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(134, 1866)
+        Me.TextBox38.Location = New System.Drawing.Point(290, 1871)
         Me.TextBox38.Name = "TextBox38"
         Me.TextBox38.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox38.TabIndex = 150
+        Me.TextBox38.TabIndex = 151
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(290, 1866)
+        Me.Label96.Location = New System.Drawing.Point(446, 1871)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
-        Me.Label96.TabIndex = 151
+        Me.Label96.TabIndex = 152
         Me.Label96.Text = ""
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(416, 1866)
+        Me.TextBox39.Location = New System.Drawing.Point(572, 1871)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox39.TabIndex = 152
+        Me.TextBox39.TabIndex = 153
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(572, 1866)
+        Me.Label98.Location = New System.Drawing.Point(728, 1871)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
-        Me.Label98.TabIndex = 153
+        Me.Label98.TabIndex = 154
         Me.Label98.Text = ""
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(698, 1866)
+        Me.Label100.Location = New System.Drawing.Point(854, 1871)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
-        Me.Label100.TabIndex = 154
+        Me.Label100.TabIndex = 155
         Me.Label100.Text = ""
         '
         'DataGridViewTextBoxColumn48
@@ -2562,266 +2561,266 @@ Partial Class form253
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(824, 1866)
+        Me.PictureBox3.Location = New System.Drawing.Point(8, 1897)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox3.TabIndex = 155
+        Me.PictureBox3.TabIndex = 156
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(8, 1952)
+        Me.Button14.Location = New System.Drawing.Point(114, 1897)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
-        Me.Button14.TabIndex = 156
+        Me.Button14.TabIndex = 157
         Me.Button14.Text = "Button14"
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(114, 1952)
+        Me.PictureBox4.Location = New System.Drawing.Point(220, 1897)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox4.TabIndex = 157
+        Me.PictureBox4.TabIndex = 158
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(220, 1952)
+        Me.PictureBox5.Location = New System.Drawing.Point(326, 1897)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox5.TabIndex = 158
+        Me.PictureBox5.TabIndex = 159
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(326, 1952)
+        Me.Button16.Location = New System.Drawing.Point(432, 1897)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
-        Me.Button16.TabIndex = 159
+        Me.Button16.TabIndex = 160
         Me.Button16.Text = "Button16"
         '
         'PictureBox6
         '
-        Me.PictureBox6.Location = New System.Drawing.Point(432, 1952)
+        Me.PictureBox6.Location = New System.Drawing.Point(538, 1897)
         Me.PictureBox6.Name = "PictureBox6"
         Me.PictureBox6.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox6.TabIndex = 160
+        Me.PictureBox6.TabIndex = 161
         '
         'Label107
         '
-        Me.Label107.Location = New System.Drawing.Point(538, 1952)
+        Me.Label107.Location = New System.Drawing.Point(644, 1897)
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
-        Me.Label107.TabIndex = 161
+        Me.Label107.TabIndex = 162
         Me.Label107.Text = "Label107"
         '
         'Label106
         '
-        Me.Label106.Location = New System.Drawing.Point(664, 1952)
+        Me.Label106.Location = New System.Drawing.Point(770, 1897)
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
-        Me.Label106.TabIndex = 162
+        Me.Label106.TabIndex = 163
         Me.Label106.Text = "Label106"
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(790, 1952)
+        Me.Label26.Location = New System.Drawing.Point(8, 1983)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
-        Me.Label26.TabIndex = 163
+        Me.Label26.TabIndex = 164
         Me.Label26.Text = ""
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(8, 2038)
+        Me.Label104.Location = New System.Drawing.Point(134, 1983)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
-        Me.Label104.TabIndex = 164
+        Me.Label104.TabIndex = 165
         Me.Label104.Text = "Label104"
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(134, 2038)
+        Me.TextBox40.Location = New System.Drawing.Point(260, 1983)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox40.TabIndex = 165
+        Me.TextBox40.TabIndex = 166
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(290, 2038)
+        Me.TextBox41.Location = New System.Drawing.Point(416, 1983)
         Me.TextBox41.Name = "TextBox41"
         Me.TextBox41.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox41.TabIndex = 166
+        Me.TextBox41.TabIndex = 167
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(446, 2038)
+        Me.TextBox6.Location = New System.Drawing.Point(572, 1983)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox6.TabIndex = 167
+        Me.TextBox6.TabIndex = 168
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(602, 2038)
+        Me.ListBox1.Location = New System.Drawing.Point(728, 1983)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox1.TabIndex = 168
+        Me.ListBox1.TabIndex = 169
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(808, 2038)
+        Me.TextBox42.Location = New System.Drawing.Point(8, 2084)
         Me.TextBox42.Name = "TextBox42"
         Me.TextBox42.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox42.TabIndex = 169
+        Me.TextBox42.TabIndex = 170
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(8, 2139)
+        Me.PictureBox7.Location = New System.Drawing.Point(164, 2084)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox7.TabIndex = 170
+        Me.PictureBox7.TabIndex = 171
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(114, 2139)
+        Me.Label17.Location = New System.Drawing.Point(270, 2084)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
-        Me.Label17.TabIndex = 171
+        Me.Label17.TabIndex = 172
         Me.Label17.Text = "Label17"
         '
         'TextBox44
         '
-        Me.TextBox44.Location = New System.Drawing.Point(240, 2139)
+        Me.TextBox44.Location = New System.Drawing.Point(396, 2084)
         Me.TextBox44.Name = "TextBox44"
         Me.TextBox44.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox44.TabIndex = 172
+        Me.TextBox44.TabIndex = 173
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(396, 2139)
+        Me.Label14.Location = New System.Drawing.Point(552, 2084)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
-        Me.Label14.TabIndex = 173
+        Me.Label14.TabIndex = 174
         Me.Label14.Text = "Label14"
         '
         'TextBox43
         '
-        Me.TextBox43.Location = New System.Drawing.Point(522, 2139)
+        Me.TextBox43.Location = New System.Drawing.Point(678, 2084)
         Me.TextBox43.Name = "TextBox43"
         Me.TextBox43.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox43.TabIndex = 174
+        Me.TextBox43.TabIndex = 175
         '
         'ButtonX2
         '
-        Me.ButtonX2.Location = New System.Drawing.Point(678, 2139)
+        Me.ButtonX2.Location = New System.Drawing.Point(834, 2084)
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
-        Me.ButtonX2.TabIndex = 175
+        Me.ButtonX2.TabIndex = 176
         Me.ButtonX2.Text = "ButtonX2"
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(784, 2139)
+        Me.PictureBox9.Location = New System.Drawing.Point(8, 2170)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox9.TabIndex = 176
+        Me.PictureBox9.TabIndex = 177
         '
         'TextBox45
         '
-        Me.TextBox45.Location = New System.Drawing.Point(8, 2225)
+        Me.TextBox45.Location = New System.Drawing.Point(114, 2170)
         Me.TextBox45.Name = "TextBox45"
         Me.TextBox45.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox45.TabIndex = 177
+        Me.TextBox45.TabIndex = 178
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(164, 2225)
+        Me.PictureBox8.Location = New System.Drawing.Point(270, 2170)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox8.TabIndex = 178
+        Me.PictureBox8.TabIndex = 179
         '
         'Label108
         '
-        Me.Label108.Location = New System.Drawing.Point(270, 2225)
+        Me.Label108.Location = New System.Drawing.Point(376, 2170)
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(120, 20)
-        Me.Label108.TabIndex = 179
+        Me.Label108.TabIndex = 180
         Me.Label108.Text = ""
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(396, 2225)
+        Me.Label61.Location = New System.Drawing.Point(502, 2170)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
-        Me.Label61.TabIndex = 180
+        Me.Label61.TabIndex = 181
         Me.Label61.Text = ""
         '
         'Label105
         '
-        Me.Label105.Location = New System.Drawing.Point(522, 2225)
+        Me.Label105.Location = New System.Drawing.Point(628, 2170)
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
-        Me.Label105.TabIndex = 181
+        Me.Label105.TabIndex = 182
         Me.Label105.Text = "Label105"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(648, 2225)
+        Me.Label34.Location = New System.Drawing.Point(754, 2170)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
-        Me.Label34.TabIndex = 182
+        Me.Label34.TabIndex = 183
         Me.Label34.Text = ""
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(774, 2225)
+        Me.Label47.Location = New System.Drawing.Point(8, 2256)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
-        Me.Label47.TabIndex = 183
+        Me.Label47.TabIndex = 184
         Me.Label47.Text = "Label47"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(8, 2311)
+        Me.Label23.Location = New System.Drawing.Point(134, 2256)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
-        Me.Label23.TabIndex = 184
+        Me.Label23.TabIndex = 185
         Me.Label23.Text = "Label23"
         '
         'TextBox46
         '
-        Me.TextBox46.Location = New System.Drawing.Point(134, 2311)
+        Me.TextBox46.Location = New System.Drawing.Point(260, 2256)
         Me.TextBox46.Name = "TextBox46"
         Me.TextBox46.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox46.TabIndex = 185
+        Me.TextBox46.TabIndex = 186
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(290, 2311)
+        Me.Label33.Location = New System.Drawing.Point(416, 2256)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
-        Me.Label33.TabIndex = 186
+        Me.Label33.TabIndex = 187
         Me.Label33.Text = "Label33"
         '
         'Label109
         '
-        Me.Label109.Location = New System.Drawing.Point(416, 2311)
+        Me.Label109.Location = New System.Drawing.Point(542, 2256)
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
-        Me.Label109.TabIndex = 187
+        Me.Label109.TabIndex = 188
         Me.Label109.Text = "Label109"
         '
         'ComboBox22
         '
-        Me.ComboBox22.Location = New System.Drawing.Point(542, 2311)
+        Me.ComboBox22.Location = New System.Drawing.Point(668, 2256)
         Me.ComboBox22.Name = "ComboBox22"
         Me.ComboBox22.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox22.TabIndex = 188
+        Me.ComboBox22.TabIndex = 189
         '
         'GroupPanel1
         '
         Me.GroupPanel1.Controls.Add(Me.ButtonX1)
-        Me.GroupPanel1.Location = New System.Drawing.Point(560, 83)
+        Me.GroupPanel1.Location = New System.Drawing.Point(454, 83)
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
-        Me.GroupPanel1.TabIndex = 189
+        Me.GroupPanel1.TabIndex = 190
         Me.GroupPanel1.Text = "GroupPanel1"
         Me.GroupPanel1.Visible = False
         '
@@ -2835,128 +2834,128 @@ Partial Class form253
         '
         'ComboBox23
         '
-        Me.ComboBox23.Location = New System.Drawing.Point(698, 2311)
+        Me.ComboBox23.Location = New System.Drawing.Point(824, 2256)
         Me.ComboBox23.Name = "ComboBox23"
         Me.ComboBox23.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox23.TabIndex = 190
+        Me.ComboBox23.TabIndex = 191
         '
         'TextBox47
         '
-        Me.TextBox47.Location = New System.Drawing.Point(8, 2338)
+        Me.TextBox47.Location = New System.Drawing.Point(8, 2283)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox47.TabIndex = 191
+        Me.TextBox47.TabIndex = 192
         '
         'Label110
         '
-        Me.Label110.Location = New System.Drawing.Point(164, 2338)
+        Me.Label110.Location = New System.Drawing.Point(164, 2283)
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
-        Me.Label110.TabIndex = 192
+        Me.Label110.TabIndex = 193
         Me.Label110.Text = "Label110"
         '
         'TextBox48
         '
-        Me.TextBox48.Location = New System.Drawing.Point(290, 2338)
+        Me.TextBox48.Location = New System.Drawing.Point(290, 2283)
         Me.TextBox48.Name = "TextBox48"
         Me.TextBox48.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox48.TabIndex = 193
+        Me.TextBox48.TabIndex = 194
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(446, 2338)
+        Me.RadioButton3.Location = New System.Drawing.Point(446, 2283)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton3.TabIndex = 194
+        Me.RadioButton3.TabIndex = 195
         Me.RadioButton3.Text = "RadioButton3"
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(592, 2338)
+        Me.RadioButton4.Location = New System.Drawing.Point(592, 2283)
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
-        Me.RadioButton4.TabIndex = 195
+        Me.RadioButton4.TabIndex = 196
         Me.RadioButton4.Text = "RadioButton4"
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(738, 2338)
+        Me.TextBox18.Location = New System.Drawing.Point(738, 2283)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox18.TabIndex = 196
+        Me.TextBox18.TabIndex = 197
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(8, 2364)
+        Me.Label120.Location = New System.Drawing.Point(8, 2309)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
-        Me.Label120.TabIndex = 197
+        Me.Label120.TabIndex = 198
         Me.Label120.Text = "Label120"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(134, 2364)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(134, 2309)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 198
+        Me.DateTimePicker1.TabIndex = 199
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(290, 2364)
+        Me.TextBox17.Location = New System.Drawing.Point(290, 2309)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox17.TabIndex = 199
+        Me.TextBox17.TabIndex = 200
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(446, 2364)
+        Me.ListBox6.Location = New System.Drawing.Point(446, 2309)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox6.TabIndex = 200
+        Me.ListBox6.TabIndex = 201
         '
         'ListBox5
         '
-        Me.ListBox5.Location = New System.Drawing.Point(652, 2364)
+        Me.ListBox5.Location = New System.Drawing.Point(652, 2309)
         Me.ListBox5.Name = "ListBox5"
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox5.TabIndex = 201
+        Me.ListBox5.TabIndex = 202
         '
         'ListBox7
         '
-        Me.ListBox7.Location = New System.Drawing.Point(8, 2465)
+        Me.ListBox7.Location = New System.Drawing.Point(8, 2410)
         Me.ListBox7.Name = "ListBox7"
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox7.TabIndex = 202
+        Me.ListBox7.TabIndex = 203
         '
         'ComboBox10
         '
-        Me.ComboBox10.Location = New System.Drawing.Point(214, 2465)
+        Me.ComboBox10.Location = New System.Drawing.Point(214, 2410)
         Me.ComboBox10.Name = "ComboBox10"
         Me.ComboBox10.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox10.TabIndex = 203
+        Me.ComboBox10.TabIndex = 204
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(370, 2465)
+        Me.Label37.Location = New System.Drawing.Point(370, 2410)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
-        Me.Label37.TabIndex = 204
+        Me.Label37.TabIndex = 205
         Me.Label37.Text = "Label37"
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(496, 2465)
+        Me.Label36.Location = New System.Drawing.Point(496, 2410)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
-        Me.Label36.TabIndex = 205
+        Me.Label36.TabIndex = 206
         Me.Label36.Text = "Label36"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(622, 2465)
+        Me.Label38.Location = New System.Drawing.Point(622, 2410)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 206
+        Me.Label38.TabIndex = 207
         Me.Label38.Text = "Label38"
         '
         'MenuStrip1
@@ -2965,7 +2964,7 @@ Partial Class form253
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.MenuStrip1.TabIndex = 207
+        Me.MenuStrip1.TabIndex = 208
         '
         'ToolStripLabel7
         '
@@ -3195,10 +3194,10 @@ Partial Class form253
         Me.Panel2.Controls.Add(Me.TextBox23)
         Me.Panel2.Controls.Add(Me.Button7)
         Me.Panel2.Controls.Add(Me.Button6)
-        Me.Panel2.Location = New System.Drawing.Point(678, 83)
+        Me.Panel2.Location = New System.Drawing.Point(572, 83)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(288, 96)
-        Me.Panel2.TabIndex = 208
+        Me.Panel2.TabIndex = 209
         Me.Panel2.Visible = False
         '
         'TextBox16
@@ -3241,19 +3240,19 @@ Partial Class form253
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(748, 2465)
+        Me.Label39.Location = New System.Drawing.Point(748, 2410)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 209
+        Me.Label39.TabIndex = 210
         Me.Label39.Text = "Label39"
         '
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(8, 83)
+        Me.GroupBox23.Location = New System.Drawing.Point(866, 83)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox23.TabIndex = 210
+        Me.GroupBox23.TabIndex = 211
         Me.GroupBox23.Text = "GroupBox23"
         Me.GroupBox23.Visible = False
         '
@@ -3267,66 +3266,66 @@ Partial Class form253
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(874, 2465)
+        Me.Button51.Location = New System.Drawing.Point(874, 2410)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
-        Me.Button51.TabIndex = 211
+        Me.Button51.TabIndex = 212
         Me.Button51.Text = "Button51"
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(8, 2566)
+        Me.Label218.Location = New System.Drawing.Point(8, 2511)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
-        Me.Label218.TabIndex = 212
+        Me.Label218.TabIndex = 213
         Me.Label218.Text = "Label218"
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(134, 2566)
+        Me.Label186.Location = New System.Drawing.Point(134, 2511)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
-        Me.Label186.TabIndex = 213
+        Me.Label186.TabIndex = 214
         Me.Label186.Text = "Label186"
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(260, 2566)
+        Me.Label185.Location = New System.Drawing.Point(260, 2511)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
-        Me.Label185.TabIndex = 214
+        Me.Label185.TabIndex = 215
         Me.Label185.Text = "Label185"
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(386, 2566)
+        Me.Label191.Location = New System.Drawing.Point(386, 2511)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
-        Me.Label191.TabIndex = 215
+        Me.Label191.TabIndex = 216
         Me.Label191.Text = "Label191"
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(512, 2566)
+        Me.Label41.Location = New System.Drawing.Point(512, 2511)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
-        Me.Label41.TabIndex = 216
+        Me.Label41.TabIndex = 217
         Me.Label41.Text = ""
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(638, 2566)
+        Me.Label42.Location = New System.Drawing.Point(638, 2511)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
-        Me.Label42.TabIndex = 217
+        Me.Label42.TabIndex = 218
         Me.Label42.Text = "Label42"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(764, 2566)
+        Me.PictureBox1.Location = New System.Drawing.Point(764, 2511)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
-        Me.PictureBox1.TabIndex = 218
+        Me.PictureBox1.TabIndex = 219
         '
         'DataGridViewTextBoxColumn13
         '
@@ -3335,40 +3334,40 @@ Partial Class form253
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(8, 2652)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 2597)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox4.TabIndex = 219
+        Me.TextBox4.TabIndex = 220
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(164, 2652)
+        Me.Label50.Location = New System.Drawing.Point(164, 2597)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
-        Me.Label50.TabIndex = 220
+        Me.Label50.TabIndex = 221
         Me.Label50.Text = "Label50"
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(290, 2652)
+        Me.Label51.Location = New System.Drawing.Point(290, 2597)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
-        Me.Label51.TabIndex = 221
+        Me.Label51.TabIndex = 222
         Me.Label51.Text = "Label51"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(416, 2652)
+        Me.TextBox9.Location = New System.Drawing.Point(416, 2597)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
-        Me.TextBox9.TabIndex = 222
+        Me.TextBox9.TabIndex = 223
         '
         'ComboBox12
         '
-        Me.ComboBox12.Location = New System.Drawing.Point(572, 2652)
+        Me.ComboBox12.Location = New System.Drawing.Point(572, 2597)
         Me.ComboBox12.Name = "ComboBox12"
         Me.ComboBox12.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox12.TabIndex = 223
+        Me.ComboBox12.TabIndex = 224
         '
         'CalendarColumn2
         '
@@ -3377,10 +3376,10 @@ Partial Class form253
         '
         'ComboBox13
         '
-        Me.ComboBox13.Location = New System.Drawing.Point(728, 2652)
+        Me.ComboBox13.Location = New System.Drawing.Point(728, 2597)
         Me.ComboBox13.Name = "ComboBox13"
         Me.ComboBox13.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox13.TabIndex = 224
+        Me.ComboBox13.TabIndex = 225
         '
         'DataGridViewTextBoxColumn14
         '
@@ -3409,80 +3408,80 @@ Partial Class form253
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(8, 2679)
+        Me.Label52.Location = New System.Drawing.Point(8, 2624)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
-        Me.Label52.TabIndex = 225
+        Me.Label52.TabIndex = 226
         Me.Label52.Text = "Label52"
         '
         'ComboBox14
         '
         Me.ComboBox14.Items.AddRange(New Object() {"أمر تسليم", "مباشر"})
-        Me.ComboBox14.Location = New System.Drawing.Point(134, 2679)
+        Me.ComboBox14.Location = New System.Drawing.Point(134, 2624)
         Me.ComboBox14.Name = "ComboBox14"
         Me.ComboBox14.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBox14.TabIndex = 226
+        Me.ComboBox14.TabIndex = 227
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(290, 2679)
+        Me.Label53.Location = New System.Drawing.Point(290, 2624)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
-        Me.Label53.TabIndex = 227
+        Me.Label53.TabIndex = 228
         Me.Label53.Text = "Label53"
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(416, 2679)
+        Me.ProgressBar1.Location = New System.Drawing.Point(416, 2624)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
-        Me.ProgressBar1.TabIndex = 228
+        Me.ProgressBar1.TabIndex = 229
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(572, 2679)
+        Me.Label72.Location = New System.Drawing.Point(572, 2624)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
-        Me.Label72.TabIndex = 229
+        Me.Label72.TabIndex = 230
         Me.Label72.Text = ""
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(698, 2679)
+        Me.Label69.Location = New System.Drawing.Point(698, 2624)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
-        Me.Label69.TabIndex = 230
+        Me.Label69.TabIndex = 231
         Me.Label69.Text = ""
         '
         'Label216
         '
-        Me.Label216.Location = New System.Drawing.Point(824, 2679)
+        Me.Label216.Location = New System.Drawing.Point(824, 2624)
         Me.Label216.Name = "Label216"
         Me.Label216.Size = New System.Drawing.Size(120, 20)
-        Me.Label216.TabIndex = 231
+        Me.Label216.TabIndex = 232
         Me.Label216.Text = ""
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 2706)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 2651)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 232
+        Me.DateTimePicker2.TabIndex = 233
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(164, 2706)
+        Me.ListBox3.Location = New System.Drawing.Point(164, 2651)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox3.TabIndex = 233
+        Me.ListBox3.TabIndex = 234
         '
         'GroupBox22
         '
         Me.GroupBox22.Controls.Add(Me.Button9)
-        Me.GroupBox22.Location = New System.Drawing.Point(130, 83)
+        Me.GroupBox22.Location = New System.Drawing.Point(8, 83)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
-        Me.GroupBox22.TabIndex = 234
+        Me.GroupBox22.TabIndex = 235
         Me.GroupBox22.Text = "GroupBox22"
         Me.GroupBox22.Visible = False
         '
@@ -3496,10 +3495,10 @@ Partial Class form253
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(370, 2706)
+        Me.Button8.Location = New System.Drawing.Point(370, 2651)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
-        Me.Button8.TabIndex = 235
+        Me.Button8.TabIndex = 236
         Me.Button8.Text = "Button8"
         '
         'ToolStrip1
@@ -3507,7 +3506,7 @@ Partial Class form253
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip1.TabIndex = 236
+        Me.ToolStrip1.TabIndex = 237
         '
         'ToolStrip2
         '
@@ -3515,7 +3514,7 @@ Partial Class form253
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 50)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
-        Me.ToolStrip2.TabIndex = 237
+        Me.ToolStrip2.TabIndex = 238
         '
         'ToolStripButton12
         '
@@ -3554,44 +3553,44 @@ Partial Class form253
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(476, 2706)
+        Me.Label46.Location = New System.Drawing.Point(476, 2651)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
-        Me.Label46.TabIndex = 238
+        Me.Label46.TabIndex = 239
         Me.Label46.Text = "Label46"
         '
         'Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(252, 83)
+        Me.Panel1.Location = New System.Drawing.Point(130, 83)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
-        Me.Panel1.TabIndex = 239
+        Me.Panel1.TabIndex = 240
         Me.Panel1.Visible = False
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(602, 2706)
+        Me.Label9.Location = New System.Drawing.Point(602, 2651)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
-        Me.Label9.TabIndex = 240
+        Me.Label9.TabIndex = 241
         Me.Label9.Text = "Label9"
         '
         'ListView7
         '
         Me.ListView7.FullRowSelect = True
         Me.ListView7.HideSelection = False
-        Me.ListView7.Location = New System.Drawing.Point(240, 2159)
+        Me.ListView7.Location = New System.Drawing.Point(396, 2104)
         Me.ListView7.Name = "ListView7"
         Me.ListView7.Size = New System.Drawing.Size(450, 150)
-        Me.ListView7.TabIndex = 241
+        Me.ListView7.TabIndex = 242
         Me.ListView7.Visible = False
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(728, 2706)
+        Me.Button5.Location = New System.Drawing.Point(728, 2651)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
-        Me.Button5.TabIndex = 242
+        Me.Button5.TabIndex = 243
         Me.Button5.Text = "Button5"
         '
         'Panel5
@@ -3599,10 +3598,10 @@ Partial Class form253
         Me.Panel5.Controls.Add(Me.RadioButton8)
         Me.Panel5.Controls.Add(Me.RadioButton7)
         Me.Panel5.Controls.Add(Me.RadioButton6)
-        Me.Panel5.Location = New System.Drawing.Point(8, 2807)
+        Me.Panel5.Location = New System.Drawing.Point(8, 2752)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 58)
-        Me.Panel5.TabIndex = 243
+        Me.Panel5.TabIndex = 244
         '
         'RadioButton8
         '
@@ -3632,10 +3631,10 @@ Partial Class form253
         '
         Me.Panel6.Controls.Add(Me.RadioButton5)
         Me.Panel6.Controls.Add(Me.RadioButton2)
-        Me.Panel6.Location = New System.Drawing.Point(312, 2807)
+        Me.Panel6.Location = New System.Drawing.Point(312, 2752)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(298, 32)
-        Me.Panel6.TabIndex = 244
+        Me.Panel6.TabIndex = 245
         '
         'RadioButton5
         '
@@ -3880,6 +3879,7 @@ Partial Class form253
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label74)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.ComboBox15)
