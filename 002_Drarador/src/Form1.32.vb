@@ -835,7 +835,7 @@ reso:
                         End If
 
 
-                        If regserial = 100 Then
+                        If Val(regserial) = 100 Then
                             come_from = 3
                         End If
 
