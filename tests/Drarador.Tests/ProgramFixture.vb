@@ -46,6 +46,111 @@ Public Class ProgramFixture
         SaveSetting("Drarador2004", "Karim_Nader", "Server", "127.0.0.1," & Port)
         SaveSetting("DraradorSoft", "corere", "con", "4")
         SaveSetting("xday1n", "software", "update", "ZA")
+        ' The Gregorian calendar, as Windows' regional settings have it (Mono's registry has no such value).
+        Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\International", "iCalendarType", "1")
+    End Sub
+
+    ' The program's main window, made once per test run as a user makes it. StartedForm: the program's own Form1 (its
+    ' default instance, as My.MyApplication starts it) shown, so that its start runs (the third start: the limited
+    ' demo); it waits about a minute once, while the licence connections refuse. MainForm: then File > New database,
+    ' the panel's boxes filled and ButtonX2 clicked (Process4 creates the company database Company, its tables and its
+    ' first user User/Password), the company's row clicked in the list, user and password typed in the login box and
+    ' Button17 clicked (Process7 logs in and opens the menus by the user's rights). Tests of screens start from it:
+    '     Dim f = program.MainForm() : ProgramFixture.ClickMenu(f, "ButtonItem0201") : ...
+    ' Message boxes the program shows meanwhile are answered with Cancel (wrap a test's own steps in MessageBoxes).
+    Public Const Company As String = "testco", User As String = "admin", Password As String = "1234"
+    Private main As Form1, loggedIn As Boolean
+
+    Public Function StartedForm() As Form1
+        If main Is Nothing Then
+            Using New MessageBoxes
+                main = Drarador.My.MyProject.Forms.Form1
+                main.Show()
+                Application.DoEvents()
+            End Using
+        End If
+        Return main
+    End Function
+
+    Public Function MainForm() As Form1
+        Dim f = StartedForm()
+        If loggedIn Then Return f
+        Using New MessageBoxes
+            ClickMenu(f, "ButtonItem0102")
+            f.TextBox3.Text = Company
+            f.TextBox8.Text = "Test Company"
+            f.TextBox14.Text = User
+            f.TextBox13.Text = Password
+            Click(f, "ButtonX2")
+            LogIn(f, User, Password)
+        End Using
+        loggedIn = True
+        Return f
+    End Function
+
+    ''' <summary>Opens the login box on the company's row of the list, types user and password and clicks Button17.</summary>
+    Public Shared Sub LogIn(f As Form1, user As String, password As String)
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Column1").Value) = Company)
+        f.DataGridView1.CurrentCell = row.Cells("Column1")
+        Dim bounds = f.DataGridView1.GetCellDisplayRectangle(0, row.Index, False)
+        f.DataGridView1.GetType().GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataGridView1, {New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + 5, 0)})
+        Application.DoEvents()
+        f.ComboBox10.Text = user
+        f.TextBox2.Text = password
+        f.Button17.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the control of that name on the form, as a user does.</summary>
+    Public Shared Sub Click(f As Form, name As String)
+        Dim b = CType(f.Controls.Find(name, True).Single(), Button)
+        Assert.True(b.Enabled AndAlso b.Visible, name & " can't be clicked")
+        b.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The menu item of that name in the form's menu bars, with the menus above it (the first is on the bar).</summary>
+    Public Shared Function MenuPath(f As Form, name As String) As List(Of ToolStripItem)
+        For Each strip As MenuStrip In AllControls(f).OfType(Of MenuStrip)()
+            Dim found = MenuPath(strip.Items, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function MenuPath(items As ToolStripItemCollection, name As String) As List(Of ToolStripItem)
+        For Each item As ToolStripItem In items
+            If item.Name = name Then Return New List(Of ToolStripItem) From {item}
+            Dim menu = TryCast(item, ToolStripDropDownItem)
+            If menu IsNot Nothing Then
+                Dim found = MenuPath(menu.DropDownItems, name)
+                If found IsNot Nothing Then
+                    found.Insert(0, item)
+                    Return found
+                End If
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grandchild As Control In AllControls(child)
+                Yield grandchild
+            Next
+        Next
+    End Function
+
+    ''' <summary>Clicks the menu item of that name as a user does: it and each menu on its way are shown and enabled.</summary>
+    Public Shared Sub ClickMenu(f As Form, name As String)
+        Dim path = MenuPath(f, name)
+        Assert.True(path IsNot Nothing, name & " is in no menu")
+        For Each item As ToolStripItem In path
+            Assert.True(item.Available AndAlso item.Enabled, name & ": " & item.Name & " is hidden or disabled")
+        Next
+        path.Last().PerformClick()
+        Application.DoEvents()
     End Sub
 
     Public Shared Function RepositoryRoot() As String

@@ -9,15 +9,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub TheThirdStartOpensForm1AndCreatesItsDatabases()
-        Using boxes As New MessageBoxes
-            Dim f As New Form1
-            f.Show()
-            Application.DoEvents()
-            Assert.Equal("127.0.0.1," & program.Port, server_name)
-            Assert.True(File.Exists(Path.Combine(program.DataFolder, "dsorce.sqlite")), String.Join(" | ", boxes.Texts))
-            Assert.True(File.Exists(Path.Combine(program.DataFolder, "qui.sqlite")))
-            f.Close()
-        End Using
+    Public Sub TheThirdStartCreatesItsDatabasesAndRunsAsTheLimitedDemo()
+        Dim f = program.StartedForm()
+        Assert.Equal("127.0.0.1," & program.Port, server_name)
+        Assert.True(File.Exists(Path.Combine(program.DataFolder, "dsorce.sqlite")))
+        Assert.True(File.Exists(Path.Combine(program.DataFolder, "qui.sqlite")))
+        Assert.True(f.DataGridView1.Rows.Count >= 10)
+        Assert.Equal(1, CInt(demo1))
+        Assert.Equal("نسخة عرض محدودة", f.Label215.Text)
     End Sub
 End Class
