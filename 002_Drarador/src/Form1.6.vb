@@ -311,7 +311,11 @@ Partial Public Class Form1
                 ' Ci is already the current culture, so swapping its calendar here still takes
                 ' effect before Format runs. Hijri_date must be formatted after this line or it
                 ' comes out Gregorian.
-                Ci.DateTimeFormat.Calendar = New Globalization.HijriCalendar
+                Try
+                    Ci.DateTimeFormat.Calendar = New Globalization.HijriCalendar
+                Catch ex As ArgumentOutOfRangeException
+                    ' Mono's ar-SA takes no other calendar than its own Umm al-Qura one (Hijri too), which stays.
+                End Try
                 Ci.NumberFormat.DigitSubstitution = Globalization.DigitShapes.NativeNational
 
                 Hijri_date = Format(DateTime.Now, "yyyy/MM/dd")
@@ -331,7 +335,11 @@ Partial Public Class Form1
 
                 Dim Ci As New Globalization.CultureInfo("AR-SA")
                 Threading.Thread.CurrentThread.CurrentCulture = Ci
-                Ci.DateTimeFormat.Calendar = New Globalization.HijriCalendar
+                Try
+                    Ci.DateTimeFormat.Calendar = New Globalization.HijriCalendar
+                Catch ex As ArgumentOutOfRangeException
+                    ' Mono's ar-SA takes no other calendar than its own Umm al-Qura one (Hijri too), which stays.
+                End Try
                 Ci.NumberFormat.DigitSubstitution = Globalization.DigitShapes.NativeNational
                 Hijri_date = Format(DateTime.Now, "yyyy/MM/dd")
             End If

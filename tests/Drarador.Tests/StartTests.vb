@@ -17,5 +17,6 @@ Public Class StartTests
         Assert.True(f.DataGridView1.Rows.Count >= 10)
         Assert.Equal(1, CInt(demo1))
         Assert.Equal("نسخة عرض محدودة", f.Label215.Text)
+        Assert.Equal(Date.Today.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture), miladi_date)
     End Sub
 End Class
