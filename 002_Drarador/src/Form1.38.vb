@@ -845,6 +845,11 @@ Partial Public Class Form1
             insert_table70("basics1")
             insert_table72("basics2")
             insert_table34("user_gaid")
+            insert_table64("mklfa")
+            insert_table_d011("strmov")
+            insert_table227("bill9")
+            insert_table_p("caltevik")
+            insert_table231_25("libraa21")
             insert_record_ug(TextBox14.Text.Trim, TextBox13.Text.Trim)
 
             Dim acc_new As String = TextBox20.Text.Trim.Split("@"c)(0)

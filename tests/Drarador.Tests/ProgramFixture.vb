@@ -28,7 +28,9 @@ Public Class ProgramFixture
         server = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" {2}",
             Path.Combine(root, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServerStandIn.exe"), DataFolder, Port)) With {
             .UseShellExecute = False, .RedirectStandardError = True})
-        AddHandler server.ErrorDataReceived, Sub(s, e) Return
+        ' The stand-in's errors (each failed statement with its SQL) are kept in DataFolder/sql.log.
+        Dim log = Path.Combine(DataFolder, "sql.log")
+        AddHandler server.ErrorDataReceived, Sub(s, e) If e.Data IsNot Nothing Then File.AppendAllText(log, e.Data & vbLf)
         server.BeginErrorReadLine()
         Dim deadline = DateTime.Now.AddSeconds(30)
         Do
