@@ -306,9 +306,11 @@ Public Class Form25
         Me.DataGrid1.TableStyles.Add(myn)
     End Sub
     Private Sub Form25_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Index 1 needs at least two installed input languages. With only one, this throws and the
-        ' form fails to load.
-        InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
+        ' Index 1 is the second installed input language. With only one installed, the current
+        ' language stays.
+        If InputLanguage.InstalledInputLanguages.Count > 1 Then
+            InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
+        End If
         Me.BackColor = Color.FromArgb(255, 241, 242, 228)
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(Module1.CSUD)

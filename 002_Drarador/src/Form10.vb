@@ -8,7 +8,7 @@ Imports System.Drawing.Printing
 Partial Public Class Form10
     Inherits System.Windows.Forms.Form
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter2 As SqlDataAdapter
     Dim data_set2 As DataSet
     Dim data_row2 As DataRow

@@ -45,7 +45,7 @@ Partial Public Class Form106
     Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter20 As SqlDataAdapter
     Dim data_adapter2 As SqlDataAdapter
     Dim data_set20 As DataSet

@@ -53,7 +53,7 @@ Partial Public Class Form144
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter4 As SqlDataAdapter
     Dim data_set4 As DataSet
     Dim strSQL4 As String

@@ -34,7 +34,7 @@ Partial Public Class Form149
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
 
-    Private mnuColoring As MenuColoring
+    Private mnuColoring As New MenuColoring
     Private data_adapter3 As SqlDataAdapter
     Private data_adapter2 As SqlDataAdapter
     Private data_adapter4 As SqlDataAdapter

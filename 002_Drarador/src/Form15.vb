@@ -7,7 +7,7 @@ Partial Public Class Form15
     ''' These fields are shared by the salse_rep methods, so values set in one call remain visible
     ''' to the next.
     ''' </summary>
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter3 As SqlDataAdapter
     Dim data_adapter4 As SqlDataAdapter
     Dim data_adapter7 As SqlDataAdapter

@@ -65,7 +65,7 @@ Partial Public Class Form151
     Friend WithEvents Label52 As System.Windows.Forms.Label
     Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
 
-    Private mnuColoring As MenuColoring
+    Private mnuColoring As New MenuColoring
     Private mnuColoring1 As MenuColoring1
     Private data_adapter4, data_adapter3, data_adapter1 As SqlDataAdapter
     Private data_set4, data_set3, data_set1 As DataSet

@@ -23,7 +23,7 @@ Partial Public Class Form16
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter20 As SqlDataAdapter
     Dim data_set20 As DataSet
     Dim data_row20 As DataRow

@@ -5,7 +5,7 @@ Partial Public Class Form168
     Friend WithEvents ToolStrip1 As ToolStrip
     Friend WithEvents ToolStripLabel1 As ToolStripLabel
 
-    Private mnuColoring As MenuColoring
+    Private mnuColoring As New MenuColoring
 
     ''' <summary>
     ''' Texts the report to the technician number in Label43, then, when CheckBox7 is checked, a

@@ -14,7 +14,7 @@ Partial Public Class Form19
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
 
-    Dim mnuColoring As Drarador.MenuColoring
+    Dim mnuColoring As New Drarador.MenuColoring
     Dim doaa1 As Integer
     Dim mhm1 As String
     Dim mhm2 As String

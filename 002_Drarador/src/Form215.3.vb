@@ -4,7 +4,7 @@ Partial Public Class Form215
     Friend WithEvents ListBox2 As ListBox
     Friend WithEvents ComboBox3 As ComboBox
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
 
     Dim data_adapter1 As SqlClient.SqlDataAdapter
     Dim data_adapter2 As SqlClient.SqlDataAdapter

@@ -12,7 +12,7 @@ Partial Public Class Form227
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents Column15 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter1 As SqlDataAdapter
     Dim data_set1 As DataSet
     Dim data_row1 As DataRow

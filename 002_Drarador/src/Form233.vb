@@ -55,7 +55,7 @@ Partial Public Class Form233
     ''' These fields are shared by every lookup handler and overwritten on each query, so no handler
     ''' can rely on their values after another has run.
     ''' </summary>
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter2 As SqlDataAdapter
     Dim data_set2 As DataSet
     Dim data_row2 As DataRow

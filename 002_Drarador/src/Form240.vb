@@ -56,7 +56,7 @@ Partial Public Class Form240
     Friend WithEvents Column24 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Button5 As System.Windows.Forms.Button
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     Dim data_adapter5 As SqlDataAdapter
     Dim data_adapter4 As SqlDataAdapter
     Dim data_adapter3 As SqlDataAdapter

@@ -23,7 +23,7 @@ Partial Public Class Form35
     Friend WithEvents Column23 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     '----------------------------
     Dim data_adapter7 As SqlDataAdapter
     Dim data_adapter2 As SqlDataAdapter

@@ -89,7 +89,7 @@ Partial Public Class Form37
     Friend WithEvents DataGridViewTextBoxColumn44 As DataGridViewTextBoxColumn
     Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
     Friend WithEvents TabItem1 As DevComponents.DotNetBar.TabItem
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     ''' <summary>
     ''' Components added to this container are released when the container is disposed. Nonvisual
     ''' components created without it need their own Dispose call.

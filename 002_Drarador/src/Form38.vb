@@ -226,12 +226,12 @@ Public Class Form38
     End Sub
 
     Private Sub Form38_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The input-language line below needs at least two installed input languages, or index 1
-        ' is out of range.
         Dim frm1 As New Form1
 
-        ' Set current language to 2nd in list.
-        InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
+        ' Set current language to 2nd in list (with only one installed, the current language stays).
+        If InputLanguage.InstalledInputLanguages.Count > 1 Then
+            InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
+        End If
         Me.BackColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(241, Byte), CType(242, Byte), CType(228, Byte))
 
         ' Another form must be active when this loads. The position comes from its size: a

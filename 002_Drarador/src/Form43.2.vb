@@ -17,7 +17,7 @@ Imports PrintStyle.PrintDataGridView
 Partial Public Class Form43
     Inherits System.Windows.Forms.Form
 
-    Dim mnuColoring As MenuColoring
+    Dim mnuColoring As New MenuColoring
     'form variable
     Dim data_adapter5, data_adapter2 As SqlDataAdapter
     Dim data_set5, data_set2 As DataSet

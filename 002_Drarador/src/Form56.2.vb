@@ -21,10 +21,11 @@ Partial Public Class Form56
             Dim schek_num, schek_num1 As Integer
 
 
-            ' Item(1) needs at least two installed input languages. With only one, it throws and
-            ' the outer handler shows A1478, so the date, the tree, the stores and the rights
-            ' below are all skipped.
-            InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages.Item(1)
+            ' Item(1) is the second installed input language. With only one installed, the current
+            ' language stays.
+            If InputLanguage.InstalledInputLanguages.Count > 1 Then
+                InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages.Item(1)
+            End If
 
             ' The day name and the date text follow the current culture.
             Label38.Text = Format(Today, "dddd")

@@ -4,13 +4,13 @@ Imports System.Data.SqlClient
 ''' into another through their equivalence rates (cnumber in the currency table).
 ''' </summary>
 Public Class Form97
-    Dim data_set1 As New DataSet
+    Dim data_table1 As New DataTable
 
     Private Sub Form97_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim data_adapter1 As New SqlDataAdapter("select * from currency order by cname", CSUD)
-            data_adapter1.Fill(data_set1)
-            For Each r As DataRow In data_set1.Tables(0).Rows
+            data_adapter1.Fill(data_table1)
+            For Each r As DataRow In data_table1.Rows
                 ComboBox1.Items.Add(r("cname"))
                 ComboBox2.Items.Add(r("cname"))
             Next
@@ -20,7 +20,7 @@ Public Class Form97
     End Sub
 
     Function rate(ByVal cname As String) As Decimal
-        For Each r As DataRow In data_set1.Tables(0).Rows
+        For Each r As DataRow In data_table1.Rows
             If r("cname") & "" = cname Then Return Val(r("cnumber") & "")
         Next
         Return 0
