@@ -16,17 +16,24 @@ export NTLM_USER_FILE="$home/ntlm" MONO_IOMAP=all
 mono stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe "$home/data" "$port" 2>>"$home/sql.log" &
 sql=$!
 trap 'kill $sql 2>/dev/null' EXIT
-# GetSetting("Drarador2004", "Karim_Nader", "Server") is kept by Mono under ~/.mono/registry: point it at the stand-in.
+# GetSetting("Drarador2004", "Karim_Nader", "Server") is kept by Mono under ~/.mono/registry: point it at the stand-in
+# (the program's second start without the protection drive sets it to <computer>\SQLEXPRESS). Windows always has
+# HKCU\Control Panel\International\iCalendarType; Mono's registry starts without it, so it is set to 1 (Gregorian).
 python3 - "127.0.0.1,$port" <<'PY'
 import os, sys, xml.etree.ElementTree as ET
-d = os.path.expanduser("~/.mono/registry/CurrentUser/software/vb and vba program settings/drarador2004/karim_nader")
-os.makedirs(d, exist_ok=True)
-f = os.path.join(d, "values.xml")
-root = ET.parse(f).getroot() if os.path.exists(f) else ET.Element("values")
-v = next((e for e in root if e.get("name") == "Server"), None)
-if v is None:
-    v = ET.SubElement(root, "value", name="Server", type="string")
-v.text = sys.argv[1]
-ET.ElementTree(root).write(f, encoding="utf-8")
+def setting(key, name, value, always=True):
+    d = os.path.expanduser("~/.mono/registry/CurrentUser/" + key)
+    os.makedirs(d, exist_ok=True)
+    f = os.path.join(d, "values.xml")
+    root = ET.parse(f).getroot() if os.path.exists(f) else ET.Element("values")
+    v = next((e for e in root if e.get("name") == name), None)
+    if v is not None and not always:
+        return
+    if v is None:
+        v = ET.SubElement(root, "value", name=name, type="string")
+    v.text = value
+    ET.ElementTree(root).write(f, encoding="utf-8")
+setting("software/vb and vba program settings/drarador2004/karim_nader", "Server", sys.argv[1])
+setting("control panel/international", "iCalendarType", "1", always=False)
 PY
 xvfb-run -a -s "-screen 0 1366x768x24" "$@" mono 002_Drarador/src/bin/Debug/net48/Drarador.exe
