@@ -798,7 +798,9 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Creates the company database named in GroupPanel1 (ButtonX2): the database on server_name, its
-    ''' guides, invoice, voucher and settings tables, the first user (TextBox14, TextBox13) with every
+    ''' guides, invoice, voucher and settings tables and every other table its screens read and write
+    ''' (each by the routine whose columns its writers fill: the one the upgrade steps tahdith67 to
+    ''' tahdith166 use for it where they create it), the first user (TextBox14, TextBox13) with every
     ''' right, and its row in dsorce's data_base under the account code of TextBox20, then lists it.
     ''' </summary>
     Private Sub Process4_Exited(sender As Object, e As EventArgs) Handles Process4.Exited
@@ -834,10 +836,10 @@ Partial Public Class Form1
             insert_table32("diary")
             insert_table_taz("drarador001")
             insert_table170("bill")
-            insert_table170("bill2")
-            insert_table170("bill3")
+            insert_table171("bill2")
+            insert_table171("bill3")
             insert_table170("bill4")
-            insert_table170("billt1")
+            insert_table228t("billt1")
             insert_table_1("bond1")
             insert_table("bond2")
             insert_table("bond3")
@@ -850,6 +852,88 @@ Partial Public Class Form1
             insert_table227("bill9")
             insert_table_p("caltevik")
             insert_table231_25("libraa21")
+            insert_table170("billt")
+            insert_table2("bill5")
+            insert_table223("bill8")
+            insert_table228("bill12")
+            insert_table227("billx9")
+            insert_table59("billx")
+            Module3.insert_billx2("billx2")
+            insert_table224("billshow")
+            insert_table("bond4")
+            insert_table("bond5")
+            insert_table("bond6")
+            insert_table("drarador005")
+            insert_table41("daily")
+            insert_table3("profit")
+            insert_table26("bchek")
+            insert_table28("addres")
+            insert_table163("history")
+            insert_table60("smat")
+            insert_table61("sbon")
+            insert_table161("ranom")
+            insert_table62("spromat")
+            insert_table623("tot_sho")
+            insert_table226("bshow1")
+            insert_table0226("bshow2")
+            insert_table226("bshow3")
+            insert_table226("bshow4")
+            insert_table_rep("rep1")
+            insert_photo("hamzaph")
+            insert_photop("hamzaphp")
+            insert_photo2("hamzaph1")
+            insert_photop1("hamzaphp1")
+            insert_photo_r("lib_add")
+            insert_photo_r("lib_ph")
+            insert_photo_r("drarador_ph")
+            insert_table_car("cc1")
+            insert_tablecomcar("cc2")
+            insert_table_phcar("pc1")
+            insert_table_phcar("phta")
+            insert_table_aka("qq1")
+            insert_tablecomaka("qq2")
+            insert_table_phaka("pq1")
+            insert_table230("drarador003")
+            insert_table231_2("drarador004")
+            insert_table235("drarador006")
+            Module3.insert_table231("drarador007")
+            Module3.insert_table231("drarador009")
+            insert_tablecomcar("drarador011")
+            insert_table_taa("drarador014", 800, 200)
+            insert_table234("drarador015")
+            insert_table231_6("drarador016")
+            insert_table232("drarador018")
+            insert_table6("drarador019")
+            insert_table2331("drarador021")
+            insert_table2331("drarador022")
+            insert_table2331("drarador023")
+            insert_table400_s("drarador025")
+            insert_table026("drarador026")
+            insert_table_lib27("drarador027")
+            insert_table02886("drarador028")
+            insert_table026("drarador029")
+            For Each t As String In {"drarador30", "drarador31", "drarador32", "drarador33", "drarador34", "drarador45", "drarador46", "drarador47", "drarador49", "drarador50", "drarador51"}
+                insert_table231_1(t)
+            Next
+            For Each t As String In {"drarador35", "drarador36", "drarador37", "drarador38", "drarador39"}
+                insert_table231_2(t)
+            Next
+            insert_table02886("drarador43")
+            insert_table231("libraa03")
+            insert_table231_3("libraa06")
+            insert_table231_3("libraa07")
+            insert_table231_3("libraa08")
+            For Each t As String In {"libraa11", "libraa13", "libraa14", "libraa15", "libraa16", "libraa19"}
+                insert_table231_4(t)
+            Next
+            insert_table_taa("libraa12", 4, 1200)
+            insert_table02886("libraa18")
+            For Each t As String In {"libraa20", "libraa22", "libraa23", "libraa24", "libraa25"}
+                insert_table231_20(t)
+            Next
+            insert_table231_60("libraa31")
+            insert_table_w1("libraw01")
+            insert_table_w1("libraw03")
             insert_record_ug(TextBox14.Text.Trim, TextBox13.Text.Trim)
 
             Dim acc_new As String = TextBox20.Text.Trim.Split("@"c)(0)
@@ -866,6 +950,31 @@ Partial Public Class Form1
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1963")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Creates table_name in the taa layout for the tables that the code fills by position and that no
+    ''' creating routine of that width makes: serial, taa01 int and taa02 to the last of count columns
+    ''' varchar(size). drarador014 takes the 800 values of insert_record800 (taa01 int and the rest
+    ''' varchar(200), as tahdith77 and tahdith98 leave them); libraa12 the 4 of Form179's insert_record001.
+    ''' </summary>
+    Sub insert_table_taa(ByVal table_name As String, ByVal count As Integer, ByVal size As Integer)
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
+        Dim oCmd88 As New SqlCommand("", oCmd.Connection)
+        Try
+            oCmd.Connection.Open()
+            Dim cols As String = "serial int not null Identity (1,1) primary key, taa01 int"
+            For i As Integer = 2 To count
+                cols &= ",taa" & i.ToString("00") & " varchar (" & size & ")"
+            Next
+            oCmd88.CommandText = "create table " + table_name + "(" + cols + ")"
+            oCmd88.ExecuteNonQuery()
+        Catch ex2 As Exception
+            MsgBox(ex2.Message, MsgBoxStyle.Exclamation, "DorroRio - A1966")
+        Finally
+            oCmd.Connection.Close()
         End Try
     End Sub
 
