@@ -10,7 +10,9 @@ Partial Public Class Form101
     Private Sub Form101_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             TextBox3.Text = box
-            TextBox1.Focus()
+            ' A Focus in Load does nothing on Windows (the screen is not shown and active yet); Mono focuses at once,
+            ' raising TextBox1's Enter before the setup below.
+            If ActiveForm Is Me Then TextBox1.Focus()
             Refresh()
             DateTimePicker1.Value = new_date
             DateTimePicker2.Value = new_date

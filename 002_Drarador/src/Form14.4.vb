@@ -25,7 +25,9 @@ Partial Public Class Form14
         If System.Windows.Forms.InputLanguage.InstalledInputLanguages.Count > 1 Then
             System.Windows.Forms.InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
         End If
-        TextBox1.Focus()
+        ' A Focus in Load does nothing on Windows (the screen is not shown and active yet); Mono focuses at once,
+        ' raising TextBox1's Enter before the setup below.
+        If ActiveForm Is Me Then TextBox1.Focus()
         Refresh()
         Label3.ForeColor = Color.FromArgb(255, 92, 91, 157)
         Label4.ForeColor = Color.FromArgb(255, 92, 91, 157)

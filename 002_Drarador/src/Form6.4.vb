@@ -30,7 +30,9 @@ Partial Public Class Form6
 
             ' Index 1 needs at least two installed input languages. Otherwise the outer Catch
             ' reports the error and the rest of the load is skipped.
-            System.Windows.Forms.InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
+            If System.Windows.Forms.InputLanguage.InstalledInputLanguages.Count > 1 Then
+                System.Windows.Forms.InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
+            End If
 
             query20 = "select * from mklfa where mklfa8 =1 order by mklfa2 asc"
             data_adapter20 = New SqlDataAdapter(query20, CSUD)

@@ -42,7 +42,9 @@ Partial Public Class Form9
 
             TextBox3.Text = dai_box
 
-            TextBox1.Focus()
+            ' A Focus in Load does nothing on Windows (the screen is not shown and active yet); Mono focuses at once,
+            ' raising TextBox1's Enter before the setup below.
+            If ActiveForm Is Me Then TextBox1.Focus()
             Me.Refresh()
             DateTimePicker1.Value = CDate(new_date)
             DateTimePicker2.Value = CDate(new_date)

@@ -519,6 +519,8 @@ Partial Class Form90
         '
         'DateTimePicker1
         '
+        Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(164, 161)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
@@ -1029,6 +1031,7 @@ Partial Class Form90
         '
         'ComboBox1
         '
+        Me.ComboBox1.Items.AddRange(New Object() {"قبض بطاقة"})
         Me.ComboBox1.Location = New System.Drawing.Point(718, 643)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)

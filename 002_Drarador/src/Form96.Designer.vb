@@ -394,6 +394,7 @@ Partial Class Form96
         '
         'RadioButton3
         '
+        Me.RadioButton3.Checked = True
         Me.RadioButton3.Location = New System.Drawing.Point(386, 111)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
@@ -534,6 +535,8 @@ Partial Class Form96
         '
         'DateTimePicker1
         '
+        Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(260, 163)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
