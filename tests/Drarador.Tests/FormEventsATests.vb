@@ -1,0 +1,349 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports Xunit.Abstractions
+
+' Issue 14, forms 6 to 101: one event of each screen driven through the screen as a user does (opened from Form1's
+' menu or as its caller opens it, a label or button clicked, a cell typed in) and what its handler is meant to do checked.
+<Collection("program")>
+Public Class FormEventsATests
+    Implements IDisposable
+    Private ReadOnly program As ProgramFixture
+    Private ReadOnly output As ITestOutputHelper
+    Private ReadOnly boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+    Private ReadOnly before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+
+    Public Sub New(program As ProgramFixture, output As ITestOutputHelper)
+        Me.program = program
+        Me.output = output
+    End Sub
+
+    ' Closes every screen the test opened (previews included).
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each x In Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(o) Not TypeOf o Is Form1).ToList()
+            x.Close()
+        Next
+        boxes.Dispose()
+        For Each t In boxes.Texts
+            output.WriteLine("message: " & t)
+        Next
+    End Sub
+
+    Private Function Open(Of T As Form)(item As String) As T
+        ProgramFixture.ClickMenu(program.MainForm(), item)
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Show(Of T As {Form, New})() As T
+        Dim f As New T
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ' A click on a label (labels serve as buttons in these screens).
+    Private Shared Sub ClickOn(f As Form, name As String)
+        Dim c = f.Controls.Find(name, True).Single()
+        Assert.True(c.Enabled, name & " is disabled")
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Rows(sql As String, value As String) As List(Of DataRow)
+        Dim da As New SqlDataAdapter(sql, CSUD)
+        da.SelectCommand.Parameters.AddWithValue("@p0", value)
+        Dim ds As New DataSet
+        da.Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ' An account a screen's new-account panel added leaves treetable's int trea10 '', which the SQL stand-in keeps as
+    ' text (SQL Server stores 0); the accounts guide then can't number its next account, so the test takes it out.
+    Private Shared Sub ForgetAccount(acom As String)
+        Using c As New SqlConnection(CSUD)
+            c.Open()
+            Dim cmd As New SqlCommand("delete from treetable where acom = @p0", c)
+            cmd.Parameters.AddWithValue("@p0", acom)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' An account added through the accounts guide (Form113: number, name, closing kind, cash (RadioButton8), ToolStripButton2).
+    Private Function AddAccount(name As String, num As String, Optional kind As Integer = 1, Optional cash As Boolean = False) As String
+        Dim f = Open(Of Form113)("ButtonItem0201")
+        f.RadioButton8.Checked = cash
+        f.TextBox1.Text = num
+        f.TextBox2.Text = name
+        f.TextBox3.Text = ""
+        f.ComboBox1.SelectedIndex = kind - 1
+        f.ToolStripButton2.PerformClick()
+        f.Close()
+        Return name & "  -" & num
+    End Function
+
+    ' A branch added through the branches screen (Form131: ToolStripButton1 new, a name, ToolStripButton2 save); a new
+    ' company has none, and the stock screens start on the first (a name already there is not added again).
+    Private Sub AddBranch(name As String)
+        Dim f = Open(Of Form131)("ButtonItem20")
+        f.ToolStripButton1.PerformClick()
+        f.TextBox1.Text = name
+        f.ToolStripButton2.PerformClick()
+        f.Close()
+    End Sub
+
+    ' An item card (or, with code Nothing, a store) saved through the items guide Form62 (ToolStripButton6 new, 7 save).
+    Private Sub AddItemOrStore(code As String, name As String, Optional goods As String = "")
+        Dim f = Open(Of Form62)("ButtonItem0202")
+        f.TabControl1.SelectedTab = If(code Is Nothing, f.TabPage1, f.TabPage3)
+        Application.DoEvents()
+        f.ToolStripButton6.PerformClick()
+        If code Is Nothing Then
+            f.TextBox5.Text = name
+        Else
+            f.TextBox19.Text = code
+            f.TextBox18.Text = name
+            f.CheckBox7.Checked = True
+            Assert.True(f.ComboBox7.Enabled)
+            f.ComboBox7.SelectedItem = goods
+        End If
+        f.ToolStripButton7.PerformClick()
+        Application.DoEvents()
+        f.Close()
+    End Sub
+
+    ' A line typed into a voucher's DataGrid: the values of its first columns.
+    Private Shared Sub TypeLine(grid As DataGrid, ParamArray values() As Object)
+        Dim lines = CType(grid.DataSource, DataTable)
+        Dim line = lines.NewRow()
+        For i = 0 To values.Length - 1
+            line(grid.TableStyles(0).GridColumnStyles(i).MappingName) = values(i)
+        Next
+        lines.Rows.Add(line)
+        grid.CurrentCell = New DataGridCell(lines.Rows.Count - 1, values.Length - 1)
+        Application.DoEvents()
+    End Sub
+
+    ' Text typed into a DataGridView cell and the cell left (CellEndEdit).
+    Private Shared Sub TypeCell(grid As DataGridView, row As Integer, column As Integer, text As String)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        Assert.True(grid.BeginEdit(True))
+        grid.EditingControl.Text = text
+        grid.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    ' The new-account panels of the receipt-on-account (Form9, Label60), daily (Form101, Label60) and purchase-return
+    ' (Form12, Label89) screens add the account under no parent.
+    <Fact>
+    Public Sub NewAccountPanels_AddTheAccount()
+        Dim f9 = Open(Of Form9)("ButtonItem0305")
+        ClickOn(f9, "Label46")
+        f9.TextBox6.Text = "9101" : f9.TextBox4.Text = "صندوق التجربة" : f9.TextBox5.Text = ""
+        ClickOn(f9, "Label38")
+        ClickOn(f9, "Label60")
+        Dim row = Rows("select * from treetable where acom = @p0", "صندوق التجربة  -9101").Single()
+        Assert.Equal("1", row("flength").ToString())
+        Assert.Empty(Rows("select * from [" & Modify_table(Modify_table(Modify_table("صندوق التجربة  -9101"))) & "]", ""))
+        ForgetAccount("صندوق التجربة  -9101")
+
+        Dim f101 = Open(Of Form101)("ButtonItem92")
+        ClickOn(f101, "Label46")
+        f101.TextBox6.Text = "9401" : f101.TextBox4.Text = "حساب اليومية" : f101.TextBox5.Text = ""
+        ClickOn(f101, "Label38")
+        ClickOn(f101, "Label60")
+        Assert.Single(Rows("select * from treetable where acom = @p0", "حساب اليومية  -9401"))
+        ForgetAccount("حساب اليومية  -9401")
+
+        ' Form12 (the old purchase-return bill) is opened by no caller.
+        Dim f12 = Show(Of Form12)()
+        f12.TextBox2.Text = "مورد المرتجع"
+        ClickOn(f12, "Label84")
+        Assert.Equal("مورد المرتجع", f12.TextBox14.Text)
+        f12.TextBox15.Text = "9951" : f12.TextBox13.Text = ""
+        ClickOn(f12, "Label89")
+        Assert.Equal("مورد المرتجع  -9951", f12.TextBox2.Text)
+        Assert.False(f12.GroupBox13.Visible)
+        Assert.Single(Rows("select * from treetable where acom = @p0", "مورد المرتجع  -9951"))
+        ForgetAccount("مورد المرتجع  -9951")
+    End Sub
+
+    <Fact>
+    Public Sub Form62_ToolStripButton7_SavesTheItemCard()
+        Dim goods = AddAccount("بضاعة آخر المدة", "9201", 3)
+        AddItemOrStore("A100", "قلم", goods)
+        Dim row = Rows("select * from treetable1 where mnumber = @p0", "A100").Single()
+        Assert.Equal("قلم  -A100", row("mcom").ToString())
+        Assert.Equal(goods, row("last_mer").ToString())
+    End Sub
+
+    ' Form74 (manufacturing) lists the items containing / starting with the text; Form66 (transfer) the item's stores.
+    <Fact>
+    Public Sub Form74_RadioButtons_FilterTheItems_Form66_CheckBox1_ListsTheStores()
+        Dim goods = AddAccount("بضاعة التصنيع", "9901", 3)
+        AddItemOrStore("C301", "قلم أزرق", goods)
+        AddItemOrStore("C302", "علبة قلم", goods)
+        AddItemOrStore(Nothing, "مستودع التصنيع")
+        Dim f74 = Open(Of Form74)("ButtonItem0410")
+        TypeCell(f74.DataGridView1, 0, 1, "قلم")
+        Assert.True(f74.GroupBox3.Visible)
+        f74.RadioButton6.Checked = True
+        Assert.Equal(2, f74.ListView1.Items.Count)
+        f74.RadioButton7.Checked = True
+        Assert.Equal("C301", f74.ListView1.Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+        f74.Close()
+
+        Dim f66 = Open(Of Form66)("ButtonItem0407")
+        TypeCell(f66.DataGridView1, 0, 0, "C301")
+        Assert.Equal("C301", f66.Label7.Text)
+        f66.CheckBox1.Checked = True
+        Assert.Contains(f66.ListView1.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems.Count > 1 AndAlso i.SubItems(1).Text = "مستودع التصنيع")
+    End Sub
+
+    ' Form8 saves a receipt voucher (Label21 add, Label51 yes) and shows it again by its number; Form96's ledger lists it.
+    <Fact>
+    Public Sub Form8_Label51_SavesTheReceipt_Form96_ShowsItInTheLedger()
+        get_box = AddAccount("صندوق القبض", "9501")
+        Dim customer = AddAccount("زبون القبض", "9502")
+        Dim f = Open(Of Form8)("ButtonItem0303")
+        TypeLine(f.DataGrid1, 250, customer, "دفعة")
+        f.DataGrid1.CurrentCell = New DataGridCell(0, 2)
+        ClickOn(f, "Label21")
+        Assert.True(f.GroupBox6.Visible)
+        ClickOn(f, "Label51")
+        Dim row = Rows("select * from bond2 where acount = @p0", customer).Single()
+        Assert.Equal(250, Val(row("credit")))
+        f.TextBox1.Text = Val(row("bnumber")).ToString()
+        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TextBox1, {EventArgs.Empty})
+        Assert.Equal(customer, f.DataGrid1.Item(0, 1).ToString())
+
+        aml = 1
+        ffdate = Format(Now, "yyyy/01/01")
+        Try
+            Dim f96 = Open(Of Form96)("ButtonItem0702")
+            f96.TextBox1.Text = customer
+            f96.ToolStripButton1.PerformClick()
+            Assert.Equal("دفتر استاذ للحساب " & customer, f96.Text)
+            Assert.Contains(f96.DataGridView2.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) Val(Convert.ToString(c.Value)) = 250))
+        Finally
+            aml = 0
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Form6_Label21_SavesThePaymentVoucher()
+        pay_box = AddAccount("صندوق الدفع", "9601")
+        Dim supplier = AddAccount("مورد الدفع", "9602")
+        ' The user's own payment box (Form212's TextBox4): none. Form1.38's insert_record_ug gives the first user "1" there.
+        Dim own = ucdp
+        ucdp = ""
+        Dim f = Open(Of Form6)("ButtonItem0304")
+        ucdp = own
+        TypeLine(f.DataGrid1, 120, supplier, "دفعة")
+        ClickOn(f, "Label21")
+        Assert.True(f.GroupBox6.Visible)
+        ProgramFixture.Click(f, "Button8")
+        Dim row = Rows("select * from bond3 where acount = @p0", supplier).Single()
+        Assert.Equal(120, Val(row("debt")))
+        Assert.Equal(pay_box, row("gacount").ToString())
+    End Sub
+
+    ' No (Label30) on the budget voucher's delete question closes it and clears its text.
+    <Fact>
+    Public Sub Form14_Label30_ClosesTheDeleteQuestion()
+        bal_box = AddAccount("صندوق الميزانية", "9931")
+        Dim f = Open(Of Form14)("ButtonItem0306")
+        f.GroupBox1.Visible = True
+        f.Label28.Text = "?"
+        ClickOn(f, "Label30")
+        Assert.False(f.GroupBox1.Visible)
+        Assert.Equal("", f.Label28.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Form20_Label38_SavesTheOpeningEntry()
+        Dim assets = AddAccount("أصول الافتتاح", "9701")
+        Dim capital = AddAccount("رأس مال الافتتاح", "9702")
+        Dim f = Open(Of Form20)("ButtonItem0302")
+        TypeLine(f.DataGrid1, 300, 0, assets)
+        TypeLine(f.DataGrid1, 0, 300, capital)
+        ClickOn(f, "Label11")
+        Assert.True(f.GroupBox6.Visible)
+        ClickOn(f, "Label38")
+        Assert.Equal(2, Rows("select * from bond1 where bkind = @p0", "افتتاحي").Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form17_Label29_OpensTheFinalReportPreview()
+        Dim f = Open(Of Form17)("ButtonItem1201")
+        ClickOn(f, "Label29")
+        Assert.Equal("معاينة تقرير ميزانية الختامي", Application.OpenForms.OfType(Of Form18)().Last().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Form77_Label12_TotalsTheItemLines()
+        Dim f = Open(Of Form77)("ButtonItem0411")
+        f.DataGridView1.Rows.Add(3)
+        f.DataGridView1.Item(0, 0).Value = "A1" : f.DataGridView1.Item(7, 0).Value = "12.5"
+        f.DataGridView1.Item(0, 1).Value = "A2" : f.DataGridView1.Item(7, 1).Value = "7.5"
+        ClickOn(f, "Label12")
+        Assert.Equal(20, Val(f.Label12.Text))
+    End Sub
+
+    ' The point of sale's keypad (Button5 "5", Button12 "0", Button10 clear) and the paid amount's change.
+    <Fact>
+    Public Sub Form67_KeypadAndTextBox5_ShowTheChange()
+        bas652 = "67"
+        Dim f = Open(Of Form67)("ButtonItem0401")
+        ProgramFixture.Click(f, "Button5")
+        ProgramFixture.Click(f, "Button12")
+        Assert.Equal("50", f.Label25.Text)
+        ProgramFixture.Click(f, "Button10")
+        Assert.Equal("", f.Label25.Text)
+        f.TextBox5.Text = "50"
+        Assert.Equal(50 - Val(f.Label13.Text), Val(f.Label20.Text))
+    End Sub
+
+    ' The restaurant point of sale (bas652 "37") opens on the default branch with a store and a cash account; its clock ticks.
+    <Fact>
+    Public Sub Form37_Timer1_ShowsTheTime()
+        AddBranch("الرئيسي")
+        AddItemOrStore(Nothing, "مستودع المطعم")
+        AddAccount("صندوق المطعم", "9961", 1, True)
+        bas652 = "37"
+        reselbox = "الرئيسي"
+        Try
+            Dim f = Open(Of Form37)("ButtonItem0401")
+            f.Label11.Text = ""
+            Dim t = DateTime.Now.AddSeconds(3)
+            Do While f.Label11.Text = "" And DateTime.Now < t
+                Application.DoEvents()
+            Loop
+            Assert.StartsWith(Format(Now, "hh:mm"), f.Label11.Text)
+        Finally
+            bas652 = "67"
+        End Try
+    End Sub
+
+    ' Form56's menu item shows only in the industrial edition: the screen is opened as that item opens it.
+    <Fact>
+    Public Sub Form56_Label95_AddsTheManufacturingOrder()
+        Dim f = Show(Of Form56)()
+        f.TextBox18.Text = "نموذج التجربة"
+        f.TextBox7.Text = "2"
+        f.RadioButton2.Checked = True
+        ClickOn(f, "Label63")
+        Assert.True(f.GroupBox10.Visible)
+        ClickOn(f, "Label95")
+        Assert.Equal("2", Rows("select * from billx where rname = @p0", "نموذج التجربة").Single()("rmade").ToString())
+        Assert.False(f.GroupBox10.Visible)
+    End Sub
+
+    ' Opened from its menu with no document number, the instalment receipt's Load starts a new receipt in the box.
+    <Fact>
+    Public Sub Form90_Load_StartsANewInstalmentReceipt()
+        get_box = AddAccount("صندوق الأقساط", "9921")
+        number = ""
+        Dim f = Open(Of Form90)("ButtonItem4002")
+        Assert.Equal("1", f.TextBox1.Text)
+        Assert.Equal(get_box, f.TextBox3.Text)
+    End Sub
+End Class
