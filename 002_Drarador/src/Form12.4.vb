@@ -208,10 +208,9 @@ Partial Public Class Form12
 
                 If rbbar = 1 Then
                     If bas23 = 0 Then
-                        ' Index 1 needs at least two installed input languages. With only one, the
-                        ' exception goes to the Catch below and the rest of loading is skipped.
                         InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
-                    ElseIf bas23 = 1 Then
+                    ElseIf bas23 = 1 And InputLanguage.InstalledInputLanguages.Count > 1 Then
+                        ' Index 1 is taken only when a second input language is installed.
                         InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
                     End If
                 Else

@@ -28,8 +28,7 @@ Partial Public Class Form6
 
             lode_comb11()
 
-            ' Index 1 needs at least two installed input languages. Otherwise the outer Catch
-            ' reports the error and the rest of the load is skipped.
+            ' Index 1 is taken only when a second input language is installed.
             If System.Windows.Forms.InputLanguage.InstalledInputLanguages.Count > 1 Then
                 System.Windows.Forms.InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
             End If

@@ -217,13 +217,12 @@ Partial Public Class Form80
                 Column16.Visible = False
             End If
 
-            ' InstalledInputLanguages(1) raises an exception when only one input language is
-            ' installed. The Catch below then shows A2185 and skips starting the invoice.
+            ' InstalledInputLanguages(1) is taken only when a second input language is installed.
             If bas11 = 0 Then
                 InputLanguage.CurrentInputLanguage =
     InputLanguage.InstalledInputLanguages(0)
 
-            ElseIf bas11 = "1" Then
+            ElseIf bas11 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
 
                 InputLanguage.CurrentInputLanguage =
                      InputLanguage.InstalledInputLanguages(1)

@@ -166,13 +166,29 @@ Public Class FormEventsATests
         ForgetAccount("مورد المرتجع  -9951")
     End Sub
 
+    ' Form62 saves an item card; Form80 (opening stock), once the invoice options (Form72) show its item-code column,
+    ' fills a line typed with the item's code.
     <Fact>
-    Public Sub Form62_ToolStripButton7_SavesTheItemCard()
-        Dim goods = AddAccount("بضاعة آخر المدة", "9201", 3)
+    Public Sub Form62_SavesTheItem_Form80_CellEndEdit_FillsTheLine()
+        AddBranch("الرئيسي")
+        AddItemOrStore(Nothing, "مستودع أول المدة")
+        Dim goods = AddAccount("بضاعة أول المدة", "9201", 3)
         AddItemOrStore("A100", "قلم", goods)
         Dim row = Rows("select * from treetable1 where mnumber = @p0", "A100").Single()
         Assert.Equal("قلم  -A100", row("mcom").ToString())
         Assert.Equal(goods, row("last_mer").ToString())
+
+        Dim options = Open(Of Form72)("ButtonItem1302")
+        options.CheckBox270.Checked = True
+        options.TextBox240.Text = "120"
+        options.Close()
+        mony = AddAccount("رأس مال أول المدة", "9202")
+        m_fm = goods
+        Dim f = Open(Of Form80)("ButtonItem0408")
+        Dim line = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells("Column7").Value) = "").Index
+        TypeCell(f.DataGridView1, line, f.DataGridView1.Columns("Column7").Index, "A100")
+        Assert.Equal("قلم", f.DataGridView1.Rows(line).Cells("Column1").Value)
+        Assert.Equal(1, Val(f.DataGridView1.Rows(line).Cells("Column2").Value))
     End Sub
 
     ' Form74 (manufacturing) lists the items containing / starting with the text; Form66 (transfer) the item's stores.
