@@ -1006,7 +1006,7 @@ Partial Public Class Form1
                         v = Format(Now(), "yyyy/MM/dd")
                     Case "ucda", "uc36", "uc38"
                         v = "0"
-                    Case "uc47", "uc49"
+                    Case "uc47", "uc49", "ucdp"
                         v = ""
                     Case "uc171"
                         v = "5"

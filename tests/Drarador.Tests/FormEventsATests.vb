@@ -248,11 +248,7 @@ Public Class FormEventsATests
     Public Sub Form6_Label21_SavesThePaymentVoucher()
         pay_box = AddAccount("صندوق الدفع", "9601")
         Dim supplier = AddAccount("مورد الدفع", "9602")
-        ' The user's own payment box (Form212's TextBox4): none. Form1.38's insert_record_ug gives the first user "1" there.
-        Dim own = ucdp
-        ucdp = ""
         Dim f = Open(Of Form6)("ButtonItem0304")
-        ucdp = own
         TypeLine(f.DataGrid1, 120, supplier, "دفعة")
         ClickOn(f, "Label21")
         Assert.True(f.GroupBox6.Visible)
