@@ -155,6 +155,14 @@ Public Class ProgramFixture
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Closes every form that is open now and was not in before (the forms a test opened).</summary>
+    Public Shared Sub CloseOpened(before As IEnumerable(Of Form))
+        For Each x As Form In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
+            x.Close()
+        Next
+        Application.DoEvents()
+    End Sub
+
     Public Shared Function RepositoryRoot() As String
         Dim d = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Do Until Directory.Exists(Path.Combine(d.FullName, "stubs"))
