@@ -262,7 +262,7 @@ Partial Public Class Form39
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1089")
         End Try
     End Sub
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         If nfz = 0 Then
             Try
                 ' The two search boxes exclude each other. Text here disables TextBox3 and
@@ -409,7 +409,7 @@ Partial Public Class Form39
             ListBox9.Visible = False
         End If
     End Sub
-    Private Sub Label2_Click(sender As Object, e As EventArgs)
+    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles Label2.Click
         Try
             mt_f = TextBox1.Text.Trim
             mt_fa = 1

@@ -133,7 +133,7 @@ Partial Public Class Form39
         ListBox9.Visible = False : ListBox11.Visible = False
 
     End Sub
-    Private Sub Form39_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form39_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' When more than one input language is installed, the second one becomes current.
         If InputLanguage.InstalledInputLanguages.Count > 1 Then
             InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
