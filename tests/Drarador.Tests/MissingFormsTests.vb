@@ -115,8 +115,8 @@ Public Class MissingFormsTests
     ' A list opens from its caller and shows the row its card keeps; a double-click opens the card on that row (the
     ' list hands the number to the card in the global the card reads).
     <Theory>
-    <InlineData("Form172", "drarador33", "Form171", Skip:="a new company has no drarador33 (made by tahdith90, which nothing calls)")>
-    <InlineData("Form185", "libraa06", "Form183", Skip:="no code creates libraa06")>
+    <InlineData("Form172", "drarador33", "Form171")>
+    <InlineData("Form185", "libraa06", "Form183")>
     Public Sub AListOpensTheCardOfThePickedRow(screen As String, table As String, card As String)
         Dim f = Company()
         AddRow(table, 7)
@@ -146,7 +146,7 @@ Public Class MissingFormsTests
 
     ' A support call's report log: the calls list (Form173, from the support dashboard) lists the closed reports; its
     ' menu item "عرض سجل الاتصال" opens Form2 on the call's number, which lists that call's reports.
-    <Fact(Skip:="a new company has no drarador34 (made by tahdith90, which nothing calls)")>
+    <Fact>
     Public Sub ACallsReportLogListsItsReports()
         Dim f = Company()
         AddRow("drarador34", 5, "taa03=12", "taa28=تقرير مغلق", "taa18=" & Format(Today, "yyyy/MM/dd"))
