@@ -44,6 +44,7 @@ Public Class ItemSearchTests
                 Assert.True(boxes.Texts.Count = 0, String.Join(" | ", boxes.Texts))
             Finally
                 ProgramFixture.CloseOpened(before)
+                RemoveItem(name)
             End Try
         End Using
     End Sub
@@ -52,18 +53,25 @@ Public Class ItemSearchTests
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ' One item of treetable1 (the other columns empty), unless it is there.
+    ' One item of treetable1 (code 99 under group 01, as the items guide places it; the other columns empty); it has
+    ' no movement table, so the test takes it away again.
     Private Shared Sub AddItem(name As String)
         Dim ds As New DataSet
-        Dim da As New SqlDataAdapter("select * from treetable1 where mname = @p", CSUD)
-        da.SelectCommand.Parameters.AddWithValue("@p", name)
-        da.Fill(ds)
-        If ds.Tables(0).Rows.Count > 0 Then Return
+        Call New SqlDataAdapter("select * from treetable1 where 1 = 0", CSUD).Fill(ds)
         Dim cols = ds.Tables(0).Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName <> "serial").Select(Function(c) c.ColumnName).ToList()
         Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("insert into treetable1 (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "@" & c)) & ")", cn)
             For Each c In cols
-                cmd.Parameters.AddWithValue("@" & c, If(c = "mname", name, ""))
+                Dim v = {"mname=" & name, "mcom=" & name & "  -99", "mnumber=99", "mfraction=0199", "flength=2", "mchek=1"}.FirstOrDefault(Function(x) x.StartsWith(c & "="))
+                cmd.Parameters.AddWithValue("@" & c, If(v Is Nothing, "", v.Substring(c.Length + 1)))
             Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Sub RemoveItem(name As String)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from treetable1 where mname = @p", cn)
+            cmd.Parameters.AddWithValue("@p", name)
             cn.Open()
             cmd.ExecuteNonQuery()
         End Using

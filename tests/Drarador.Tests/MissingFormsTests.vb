@@ -5,10 +5,21 @@ Imports System.Reflection
 ' program's own callers and doing what the callers open them for.
 <Collection("program")>
 Public Class MissingFormsTests
+    Implements IDisposable
     Private ReadOnly program As ProgramFixture
+    Private ReadOnly before As List(Of Form)
 
+    ' Each test starts from the logged-in main window and ends with the forms it opened closed.
     Public Sub New(program As ProgramFixture)
         Me.program = program
+        program.MainForm()
+        before = Application.OpenForms.Cast(Of Form)().ToList()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using New MessageBoxes
+            ProgramFixture.CloseOpened(before)
+        End Using
     End Sub
 
     ' File > Calculator: the keys build the number and the operators apply left to right.
@@ -93,8 +104,9 @@ Public Class MissingFormsTests
         Using boxes As New MessageBoxes With {.Reply = DialogResult.Yes}
             Dim invoice = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
             Try
-                Dim seen As String = Nothing
+                Dim seen As String = Nothing, account As Form102 = Nothing
                 WhenShown(Of Form102)(Sub(dialog)
+                                          account = dialog
                                           seen = dialog.TextBox2.Text
                                           dialog.TextBox1.Text = "9901"
                                           boxes.Reply = DialogResult.OK
@@ -106,6 +118,8 @@ Public Class MissingFormsTests
                 Assert.Equal(name, seen)
                 Assert.Equal(1, Rows("select * from treetable where aname = @p", name).Count)
                 Assert.Equal("", new_name10)
+                ' A closed dialog stays undisposed; Mono would finalize it, with its message box, at exit and crash.
+                account.Dispose()
             Finally
                 invoice.Close()
             End Try

@@ -155,10 +155,12 @@ Public Class ProgramFixture
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Closes every form that is open now and was not in before (the forms a test opened).</summary>
+    ''' <summary>Closes every form that is open now and was not in before (the forms a test opened); one that Mono
+    ''' leaves undisposed (hidden, or closed in its Load) is disposed, or Mono finalizes it at exit and crashes.</summary>
     Public Shared Sub CloseOpened(before As IEnumerable(Of Form))
         For Each x As Form In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
             x.Close()
+            If Not x.IsDisposed Then x.Dispose()
         Next
         Application.DoEvents()
     End Sub
@@ -172,6 +174,10 @@ Public Class ProgramFixture
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The forms still open, the main window among them, are disposed before the run ends (see CloseOpened).
+        Using New MessageBoxes
+            CloseOpened({})
+        End Using
         Try
             server.Kill()
         Catch ex As InvalidOperationException
