@@ -5,10 +5,21 @@ Imports System.Reflection
 ' program's own callers and doing what the callers open them for.
 <Collection("program")>
 Public Class MissingFormsTests
+    Implements IDisposable
     Private ReadOnly program As ProgramFixture
+    Private ReadOnly before As List(Of Form)
 
+    ' Each test starts from the logged-in main window and ends with the forms it opened closed.
     Public Sub New(program As ProgramFixture)
         Me.program = program
+        program.MainForm()
+        before = Application.OpenForms.Cast(Of Form)().ToList()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using New MessageBoxes
+            ProgramFixture.CloseOpened(before)
+        End Using
     End Sub
 
     ' File > Calculator: the keys build the number and the operators apply left to right.
@@ -93,8 +104,9 @@ Public Class MissingFormsTests
         Using boxes As New MessageBoxes With {.Reply = DialogResult.Yes}
             Dim invoice = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
             Try
-                Dim seen As String = Nothing
+                Dim seen As String = Nothing, account As Form102 = Nothing
                 WhenShown(Of Form102)(Sub(dialog)
+                                          account = dialog
                                           seen = dialog.TextBox2.Text
                                           dialog.TextBox1.Text = "9901"
                                           boxes.Reply = DialogResult.OK
@@ -106,6 +118,8 @@ Public Class MissingFormsTests
                 Assert.Equal(name, seen)
                 Assert.Equal(1, Rows("select * from treetable where aname = @p", name).Count)
                 Assert.Equal("", new_name10)
+                ' A closed dialog stays undisposed; Mono would finalize it, with its message box, at exit and crash.
+                account.Dispose()
             Finally
                 invoice.Close()
             End Try
@@ -115,8 +129,8 @@ Public Class MissingFormsTests
     ' A list opens from its caller and shows the row its card keeps; a double-click opens the card on that row (the
     ' list hands the number to the card in the global the card reads).
     <Theory>
-    <InlineData("Form172", "drarador33", "Form171", Skip:="a new company has no drarador33 (made by tahdith90, which nothing calls)")>
-    <InlineData("Form185", "libraa06", "Form183", Skip:="no code creates libraa06")>
+    <InlineData("Form172", "drarador33", "Form171")>
+    <InlineData("Form185", "libraa06", "Form183")>
     Public Sub AListOpensTheCardOfThePickedRow(screen As String, table As String, card As String)
         Dim f = Company()
         AddRow(table, 7)
@@ -146,7 +160,7 @@ Public Class MissingFormsTests
 
     ' A support call's report log: the calls list (Form173, from the support dashboard) lists the closed reports; its
     ' menu item "عرض سجل الاتصال" opens Form2 on the call's number, which lists that call's reports.
-    <Fact(Skip:="a new company has no drarador34 (made by tahdith90, which nothing calls)")>
+    <Fact>
     Public Sub ACallsReportLogListsItsReports()
         Dim f = Company()
         AddRow("drarador34", 5, "taa03=12", "taa28=تقرير مغلق", "taa18=" & Format(Today, "yyyy/MM/dd"))
