@@ -515,8 +515,7 @@ Partial Public Class Form176
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", ""
+                                     "", "", ""
                                      )
 
                         Insert_record(name2, now_number_bill, TextBox2.Text.Trim, m_discount, ToolStripComboBox3.Text,
@@ -577,8 +576,7 @@ Partial Public Class Form176
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", ""
+                                     "", "", ""
                                      )
 
                         Insert_record(name2, now_number_bill, TextBox2.Text.Trim, m_discount,
@@ -737,8 +735,7 @@ Partial Public Class Form176
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", ""
+                                     "", "", ""
                                      )
 
                         Insert_record(name2, now_number_bill, TextBox2.Text.Trim, m_discount, ToolStripComboBox3.Text,

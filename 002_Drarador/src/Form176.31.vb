@@ -804,8 +804,7 @@ Partial Public Class Form176
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", ""
+                                     "", "", ""
                                      )
 
                         Insert_record(name2, now_number_bill, TextBox2.Text.Trim, m_discount, ToolStripComboBox3.Text,
@@ -866,8 +865,7 @@ Partial Public Class Form176
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", ""
+                                     "", "", ""
                                      )
 
                         Insert_record(name2, now_number_bill, TextBox2.Text.Trim, m_discount,
@@ -1026,8 +1024,7 @@ Partial Public Class Form176
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
                                      "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", "",
-                                     "", "", "", "", "", "", "", "", "", ""
+                                     "", "", ""
                                      )
 
                         Insert_record(name2, now_number_bill, TextBox2.Text.Trim, m_discount, ToolStripComboBox3.Text,
