@@ -247,7 +247,7 @@ Partial Public Class Form103
             ComboBox14.Text = bas246
             TextBox9.Text = ""
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
 
             ' add_fa11 is 0 only while ComboBox6 is set below, then goes back to 1. If smony is
             ' outside 0–9, ComboBox6 keeps its previous text.

@@ -568,12 +568,12 @@ Partial Public Class Form103
 
             End If
 
-            ' Setting "1" needs at least two installed input languages. Otherwise
-            ' InstalledInputLanguages(1) throws and the setup stops.
+            ' Setting "1" takes the second input language only when one is installed; with one,
+            ' the current language stays.
             If bas13 = "0" Then
                 Windows.Forms.InputLanguage.CurrentInputLanguage =
                              System.Windows.Forms.InputLanguage.InstalledInputLanguages(0)
-            ElseIf bas13 = "1" Then
+            ElseIf bas13 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 Windows.Forms.InputLanguage.CurrentInputLanguage =
                             System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
             End If

@@ -385,12 +385,12 @@ Partial Public Class Form115
             End If
 
             If bbar = 1 Then
-                ' Index 1 needs at least two installed input languages. Otherwise the exception
-                ' lands in the outer Catch, and the column settings below are skipped.
+                ' Index 1 is taken only when a second input language is installed; with one, the
+                ' current language stays.
                 If bas23 = 0 Then
                     InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
 
-                ElseIf bas23 = 1 Then
+                ElseIf bas23 = 1 And InputLanguage.InstalledInputLanguages.Count > 1 Then
                     InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
                 End If
             Else

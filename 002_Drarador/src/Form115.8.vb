@@ -52,7 +52,7 @@ Partial Public Class Form115
             Lode_comb2()
             ComboBox1.Text = dpayw
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             ' pmony selects the default price level, one name for each value from 0 to 9.
             If pmony = 0 Then
                 ComboBox6.Text = "مستهلك"

@@ -348,7 +348,7 @@ Partial Public Class Form120
                 old_orderz = 0
                 ToolStripTextBox1.Text = t1
                 TextBox1.Text = ""
-                DateTimePicker1.Text = Now
+                DateTimePicker1.Value = Now
                 DomainUpDown1.Text = 1
                 ComboBox3.Text = bas42
                 TextBox6.Text = 1

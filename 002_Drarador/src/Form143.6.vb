@@ -342,11 +342,10 @@ Partial Public Class Form143
                 Label9.Visible = True
             End If
             If bas13 = 0 Then
-                ' bas13 picks the first or second installed input language. With only one language
-                ' installed, index 1 raises an error. The outer handler then shows A4178 and the
-                ' rest of the load is skipped.
+                ' bas13 picks the first or second installed input language; the second only when
+                ' one is installed (with one, the current language stays).
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
-            ElseIf bas13 = 1 Then
+            ElseIf bas13 = 1 And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
             End If
 

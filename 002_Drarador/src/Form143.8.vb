@@ -233,7 +233,7 @@ Partial Public Class Form143
                 ComboBox12.Visible = True
             End If
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
 
             ' smony 0 to 9 picks the price level. Any other value leaves ComboBox6 unchanged.
             If smony = 0 Then

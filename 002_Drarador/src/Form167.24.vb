@@ -53,7 +53,7 @@ Partial Public Class Form167
             lode_comb2()
             ToolStripCombo2()
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             ' close_lan "1" and "3" both use the Arabic label and "2" the English one. Any other
             ' close_lan, or a bas355 outside 0 to 9, leaves ComboBox6 unchanged.
             If bas355 = 0 Then

@@ -291,10 +291,10 @@ Partial Public Class Form167
 
             ''''''''''''''''' نظام لغة الكتابة 
             If bas336 = 0 Then
-                ' Index 1 needs a second installed input language. With only one, the collection
-                ' indexer throws, and the outer handler ends the load here with the A4158 message.
+                ' Index 1 is taken only when a second input language is installed; with one, the
+                ' current language stays.
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
-            ElseIf bas336 = 1 Then
+            ElseIf bas336 = 1 And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
             End If
             ' bas355 values 0 to 9 choose the default price basis shown in ComboBox6. Any other

@@ -385,7 +385,7 @@ Partial Public Class Form176
             End If
 
             DateTimePicker1.Value = Now()
-            DateTimePicker2.Text = Now()
+            DateTimePicker2.Value = Now()
             ' Items(0) needs at least one item in ComboBox21. With none it throws, and the rest of
             ' the reset is skipped.
             ComboBox21.Text = ComboBox21.Items(0)

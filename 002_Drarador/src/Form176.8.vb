@@ -425,11 +425,10 @@ Partial Public Class Form176
             End If
 
             If bas402 = "0" Then
-                ' InstalledInputLanguages(1) throws when only one input language is installed. The
-                ' outer handler then catches it, so every step after this one is skipped for that
-                ' run.
+                ' Index 1 is taken only when a second input language is installed; with one, the
+                ' current language stays.
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
-            ElseIf bas402 = "1" Then
+            ElseIf bas402 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
             End If
 

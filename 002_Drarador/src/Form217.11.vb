@@ -289,8 +289,8 @@ Partial Public Class Form217
                 ToolStripLabel3.Text = user_name
                 ToolStripLabel9.Text = ""
                 ToolStripLabel5.Visible = True
-                DateTimePicker1.Text = Now()
-                DateTimePicker2.Text = Now()
+                DateTimePicker1.Value = Now()
+                DateTimePicker2.Value = Now()
                 TextBox2.Text = ""
                 ComboBox10.Text = bas656
                 ComboBox19.Text = ""

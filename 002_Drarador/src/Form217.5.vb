@@ -239,10 +239,10 @@ Partial Public Class Form217
             End If
 
             If bas627 = "0" Then
-                ' Item(1) throws when only one input language is installed. The outer Catch then
-                ' shows the error and the rest of this setup does not run.
+                ' Item(1) is taken only when a second input language is installed; with one, the
+                ' current language stays.
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages.Item(0)
-            ElseIf bas627 = "1" Then
+            ElseIf bas627 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages.Item(1)
             End If
 

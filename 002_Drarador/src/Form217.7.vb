@@ -309,7 +309,7 @@ Partial Public Class Form217
             Label2.Text = "0"
             Label3.Text = "0"
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             DomainUpDown1.Text = "1"
             ' cler_datagrid runs after the header fields are set. If it fails, those fields keep
             ' their new values.

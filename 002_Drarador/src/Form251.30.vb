@@ -235,7 +235,7 @@ Partial Public Class Form251
             ComboBox14.Text = bas246
             TextBox9.Text = ""
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
 
             ' add_fa11 stays "0" while ComboBox6 is being set, and is raised to "1" only after all
             ' the price-level branches. Anything that reads it during these assignments sees "0".

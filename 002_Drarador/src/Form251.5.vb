@@ -573,12 +573,12 @@ Partial Public Class Form251
             End If
 
 
-            ' Index 1 needs at least two installed input languages. Otherwise the exception ends
-            ' setup through the outer Catch.
+            ' Index 1 is taken only when a second input language is installed; with one, the
+            ' current language stays.
             If bas13 = "0" Then
                 System.Windows.Forms.InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
 
-            ElseIf bas13 = "1" Then
+            ElseIf bas13 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 System.Windows.Forms.InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
 
             End If

@@ -553,11 +553,11 @@ Partial Public Class form253
             End If
 
             If bas13 = "0" Then
-                ' InstalledInputLanguages is indexed by installation order. Index 1 throws when
-                ' only one input language is installed, and that error lands in the outer Catch.
+                ' InstalledInputLanguages is indexed by installation order. Index 1 is taken only
+                ' when a second input language is installed; with one, the current language stays.
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
 
-            ElseIf bas13 = "1" Then
+            ElseIf bas13 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
 
             End If

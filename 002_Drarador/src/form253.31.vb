@@ -229,7 +229,7 @@ Partial Public Class form253
             ComboBox14.Text = bas246
             TextBox9.Text = ""
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
 
 
             ' add_fa11 is "0" while the price-tier text below is set, and becomes 1 only
