@@ -13,7 +13,7 @@ Public Class FormEventsBTests
     End Sub
 
     ' The sales invoice screen the invoice options choose (bas750, then bas653 and bas785, as Form10 saves them),
-    ' the journal voucher and the output invoice: Load sets the title (Process5_Exited for the invoices), and
+    ' the journal voucher and the goods-out invoice: Load sets the title (Process5_Exited for the invoices), and
     ' FormClosing writes the exit row to the user log libraa21.
     <Theory>
     <InlineData("ButtonItem0402", "0", "0", "0", "Form263", "فاتورة مبيعات ")>
@@ -24,6 +24,7 @@ Public Class FormEventsBTests
     <InlineData("ButtonItem102", "0", "0", "0", "Form217", "فاتورة اخراج ")>
     Public Sub AScreenTakesItsTitleOnLoadAndLogsItsExit(item As String, b750 As String, b653 As String, b785 As String, screen As String, title As String)
         Dim f = Company()
+        Dim was = {bas750, bas653, bas785}
         bas750 = b750 : bas653 = b653 : bas785 = b785
         Try
             WithAccounts(Sub() WithScreens(Sub()
@@ -36,13 +37,14 @@ Public Class FormEventsBTests
                             Assert.Contains("خروج", rows.Last().ItemArray.Select(Function(v) v.ToString()))
                         End Sub))
         Finally
-            bas750 = "0" : bas653 = "0" : bas785 = "0"
+            bas750 = was(0) : bas653 = was(1) : bas785 = was(2)
         End Try
     End Sub
 
-    ' Dates and small screens: the day-back button of the stock movement report (Form205), the company on the
-    ' report of Form189 (its Load), the new-record button of the service card (Form123), Escape in the seller
-    ' list of Form218, the quick-entry choice of the items directory (Form231).
+    ' Reports and directories: the day-back button of the items' profit and loss (Form205), the company and store
+    ' choice on the detailed daily sales report (Form189, its Load), the new-record button of the employees
+    ' directory (Form123), Escape in the account list of the customer fees screen (Form218), RadioButton7 of the
+    ' items directory (Form231) disabling the group boxes it rules out.
     <Fact>
     Public Sub SmallScreensAnswerTheirEvents()
         Dim f = Company()
@@ -77,7 +79,7 @@ Public Class FormEventsBTests
                     End Sub)
     End Sub
 
-    ' The purchase invoice (Form115, Label40) and the sales return (Form143, Escape in the item list ListView1)
+    ' The purchase invoice (Form115, Label40) and the sales order (Form143, Escape in the item list ListView1)
     ' close the item search panel and clear its search text.
     <Fact>
     Public Sub TheItemSearchPanelClosesOnItsLabelAndOnEscape()
@@ -98,12 +100,12 @@ Public Class FormEventsBTests
                     End Sub)
     End Sub
 
-    ' The price quote (Form167): its reminder button opens the reminder card (Form78) for a quote. The customer
+    ' The price quote (Form167): its reminder button opens the reminder card (Form78) for a quote. The sales
     ' return (Form176): typing the extra discount (TextBox40) recomputes the net (Tut).
     <Fact>
     Public Sub TheQuoteOpensAReminderAndTheReturnTakesItsDiscount()
         Dim f = Company()
-        WithScreens(Sub()
+        WithAccounts(Sub() WithScreens(Sub()
                         Dim q167 = CType(Opened("Form167", Sub() ProgramFixture.ClickMenu(f, "ButtonItem54")), Form167)
                         Opened("Form78", Sub() q167.ToolStripButton11.PerformClick())
                         Assert.Equal("عرض سعر", tzkeer8)
@@ -114,12 +116,41 @@ Public Class FormEventsBTests
                         r176.TextBox40.Text = "15"
                         Assert.Equal("85", r176.Label26.Text)
                         Assert.Equal("15", r176.Label2.Text)
-                    End Sub)
+                        Assert.False(r176.IsDisposed)
+                    End Sub))
     End Sub
 
-    ' The support dashboard (Form152) opens the maintenance card (Form151); a phone service is free.
+    ' A price quote's line saves to billt1 and a sales return's to bill3: insert_record11 and Insert_record170
+    ' pass the tables' 215 columns.
+    <Theory>
+    <InlineData("ButtonItem54", "Form167", "billt1")>
+    <InlineData("ButtonItem0403", "Form176", "bill3")>
+    Public Sub AnInvoiceSavesItsLine(item As String, screen As String, table As String)
+        Dim f = Company()
+        Dim before = Rows("select * from " & table).Count
+        WithAccounts(Sub()
+                         Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+                             Dim inv = Opened(screen, Sub() ProgramFixture.ClickMenu(f, item))
+                             Try
+                                 Dim grid = CType(Member(inv, "DataGridView1"), DataGridView)
+                                 Assert.True(grid.Rows.Count > 0, String.Join(" | ", boxes.Texts))
+                                 Dim line = grid.Rows(0)
+                                 line.Cells("Column1").Value = "100" : line.Cells("Column2").Value = "قلم" : line.Cells("Column3").Value = "3"
+                                 line.Cells("Column7").Value = "2.5" : line.Cells("Column9").Value = "7.5"
+                                 boxes.Texts.Clear()
+                                 CType(Member(inv, "ToolStripButton2"), ToolStripButton).PerformClick()
+                                 Application.DoEvents()
+                                 Assert.True(before + 1 = Rows("select * from " & table).Count, String.Join(" | ", boxes.Texts))
+                             Finally
+                                 inv.Close()
+                             End Try
+                         End Using
+                     End Sub)
+    End Sub
+
+    ' The support dashboard (Form152) opens a support call (Form151); a call by phone is a free service.
     <Fact>
-    Public Sub AMaintenanceCardPricesAPhoneServiceFree()
+    Public Sub APhoneSupportCallIsFree()
         Dim f = Company()
         WithScreens(Sub()
                         Dim board = CType(Opened("Form152", Sub() ProgramFixture.ClickMenu(f, "ButtonItem117")), Form152)
@@ -131,9 +162,9 @@ Public Class FormEventsBTests
                     End Sub)
     End Sub
 
-    ' Form117 (the expense invoice): a typed expense (TextBox8) is added into the total.
+    ' The service transactions review (Form117): a typed fee (TextBox8) is added into the total.
     <Fact>
-    Public Sub AnExpenseAddsToTheTotal()
+    Public Sub AFeeAddsToTheTotal()
         Dim f = Company()
         WithScreens(Sub()
                         Dim e117 = CType(Opened("Form117", Sub() ProgramFixture.ClickMenu(f, "ButtonItem108")), Form117)
@@ -143,31 +174,56 @@ Public Class FormEventsBTests
                     End Sub)
     End Sub
 
-    ' The company with a store, as the items guide saves one, and a sales account made in the chart of accounts
-    ' (Form113). The invoices close at Load while the company has no store or their accounts are not linked.
+    ' The company as MissingFormsTests first makes it (the financial year's start saved in File options, a store as
+    ' the items guide saves one), the closing-stock and sales accounts made in the chart of accounts (Form113) and
+    ' an item (100, a pen at 2.5) made in the items directory (Form231). The invoices close at Load while the
+    ' company has no store or their accounts are not linked.
     Private Function Company() As Form1
         Dim f = program.MainForm()
-        If Rows("select * from stores1").Count = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+        If Rows("select * from stores1").Count = 0 Then
+            WithScreens(Sub()
+                            Dim options = CType(Opened("Form10", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1301")), Form10)
+                            options.DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                            options.ToolStripButton2.PerformClick()
+                        End Sub)
+            Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+        End If
         If Rows("select * from treetable where anumber = '3'").Count = 0 Then
             WithScreens(Sub()
                             Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
-                            a.TextBox1.Text = "3" : a.TextBox2.Text = "المبيعات" : a.ComboBox1.Text = "متاجرة"
-                            a.ToolStripButton2.PerformClick()
+                            For Each acc In {"1004:بضاعة آخر مدة", "3:المبيعات"}
+                                a.ToolStripButton1.PerformClick()
+                                a.TextBox1.Text = acc.Split(":"c)(0) : a.TextBox2.Text = acc.Split(":"c)(1) : a.ComboBox1.Text = "متاجرة"
+                                a.ToolStripButton2.PerformClick()
+                            Next
+                        End Sub)
+        End If
+        If Rows("select * from treetable1 where mnumber = '100'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = "100" : d.TextBox18.Text = "قلم" : d.TextBox6.Text = "2.5"
+                            d.ToolStripButton2.PerformClick()
                         End Sub)
         End If
         Return f
     End Function
 
     ' Runs the steps with the invoice options' accounts (sales, discount, transport, receivables, cash box, the
-    ' output invoice's credit account) linked to the sales account, as the invoice options set them, and unlinked
-    ' again after.
+    ' goods-out invoice's credit account, the return's trading accounts) linked to the sales account, as the invoice
+    ' options set them, and as they were again after.
     Private Shared Sub WithAccounts(steps As Action)
         Dim acc = CStr(Rows("select * from treetable where anumber = '3'").Single()("acom"))
+        Dim was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas656, bas410, bas411, bas412, bas413}
         m_sel = acc : m_sdis_s = acc : m_tran_s = acc : d_payment = acc : selbox = acc : bas656 = acc
+        bas410 = acc : bas411 = acc : bas412 = acc : bas413 = acc
         Try
             steps()
         Finally
-            m_sel = "" : m_sdis_s = "" : m_tran_s = "" : d_payment = "" : selbox = "" : bas656 = ""
+            m_sel = was(0) : m_sdis_s = was(1) : m_tran_s = was(2) : d_payment = was(3) : selbox = was(4) : bas656 = was(5)
+            bas410 = was(6) : bas411 = was(7) : bas412 = was(8) : bas413 = was(9)
         End Try
     End Sub
 
@@ -199,6 +255,10 @@ Public Class FormEventsBTests
         Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
         Assert.True(found.Count = 1, screen & " did not open")
         Return found(0)
+    End Function
+
+    Private Shared Function Member(f As Form, name As String) As Object
+        Return f.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
     End Function
 
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
