@@ -128,24 +128,18 @@ Public Class FormEventsBTests
     Public Sub AnInvoiceSavesItsLine(item As String, screen As String, table As String)
         Dim f = Company()
         Dim before = Rows("select * from " & table).Count
-        WithAccounts(Sub()
-                         Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
-                             Dim inv = Opened(screen, Sub() ProgramFixture.ClickMenu(f, item))
-                             Try
-                                 Dim grid = CType(Member(inv, "DataGridView1"), DataGridView)
-                                 Assert.True(grid.Rows.Count > 0, String.Join(" | ", boxes.Texts))
-                                 Dim line = grid.Rows(0)
-                                 line.Cells("Column1").Value = "100" : line.Cells("Column2").Value = "قلم" : line.Cells("Column3").Value = "3"
-                                 line.Cells("Column7").Value = "2.5" : line.Cells("Column9").Value = "7.5"
-                                 boxes.Texts.Clear()
-                                 CType(Member(inv, "ToolStripButton2"), ToolStripButton).PerformClick()
-                                 Application.DoEvents()
-                                 Assert.True(before + 1 = Rows("select * from " & table).Count, String.Join(" | ", boxes.Texts))
-                             Finally
-                                 inv.Close()
-                             End Try
-                         End Using
-                     End Sub)
+        WithAccounts(Sub() WithScreens(Sub(boxes)
+                                           Dim inv = Opened(screen, Sub() ProgramFixture.ClickMenu(f, item))
+                                           Dim grid = CType(Member(inv, "DataGridView1"), DataGridView)
+                                           Assert.True(grid.Rows.Count > 0, String.Join(" | ", boxes.Texts))
+                                           Dim line = grid.Rows(0)
+                                           line.Cells("Column1").Value = "100" : line.Cells("Column2").Value = "قلم" : line.Cells("Column3").Value = "3"
+                                           line.Cells("Column7").Value = "2.5" : line.Cells("Column9").Value = "7.5"
+                                           boxes.Texts.Clear()
+                                           CType(Member(inv, "ToolStripButton2"), ToolStripButton).PerformClick()
+                                           Application.DoEvents()
+                                           Assert.True(before + 1 = Rows("select * from " & table).Count, String.Join(" | ", boxes.Texts))
+                                       End Sub))
     End Sub
 
     ' The support dashboard (Form152) opens a support call (Form151); a call by phone is a free service.
@@ -234,11 +228,11 @@ Public Class FormEventsBTests
     End Function
 
     ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
-    Private Shared Sub WithScreens(steps As Action)
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()
-        Using New MessageBoxes With {.Reply = DialogResult.OK}
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
             Try
-                steps()
+                steps(boxes)
             Finally
                 For Each x In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
                     x.Close()
