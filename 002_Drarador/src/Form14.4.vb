@@ -25,7 +25,6 @@ Partial Public Class Form14
         If System.Windows.Forms.InputLanguage.InstalledInputLanguages.Count > 1 Then
             System.Windows.Forms.InputLanguage.CurrentInputLanguage = System.Windows.Forms.InputLanguage.InstalledInputLanguages(1)
         End If
-        TextBox1.Focus()
         Refresh()
         Label3.ForeColor = Color.FromArgb(255, 92, 91, 157)
         Label4.ForeColor = Color.FromArgb(255, 92, 91, 157)
@@ -71,6 +70,8 @@ Partial Public Class Form14
                    "where bond6.bkind = 'ميزانية ' ",
                    "",
                    "order by bnumber asc")
+        ' Under Mono Focus takes effect while the form loads and runs TextBox1_Enter, which reads the fields added above.
+        TextBox1.Focus()
         '
         ' Create the comand for accessing data
         oCmd = New SqlClient.SqlCommand

@@ -8,9 +8,9 @@ Public Class Form145
         ToolStrip1.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
         ToolStripLabel1.Text = comp_name
         DateTimePicker1.Text = ffdate
-        DateTimePicker2.Text = Now
+        DateTimePicker2.Value = Now
         ' Sets the end date two days after today.
-        DateTimePicker2.Text = DateTimePicker2.Value.AddDays(2)
+        DateTimePicker2.Value = DateTimePicker2.Value.AddDays(2)
         Call lode_comb1()
     End Sub
 

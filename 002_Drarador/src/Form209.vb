@@ -1128,7 +1128,7 @@ Public Class Form209
             ComboBox1.Enabled = False
             ComboBox1.Text = ComboBox1.Items(0)
             DateTimePicker2.Enabled = True
-            DateTimePicker2.Text = "01/01"
+            DateTimePicker2.Value = "01/01"
         End If
     End Sub
 End Class

@@ -208,8 +208,7 @@ Partial Public Class Form3
 
     ''' <summary>
     ''' Microsoft.VisualBasic.Collection is 1-based, its keys compare without regard to case, and
-    ''' Add with a key already present throws, so check Contains before adding. The field stays
-    ''' Nothing until something creates the collection.
+    ''' Add with a key already present throws, so check Contains before adding.
     ''' </summary>
-    Dim m_FieldInfos As Microsoft.VisualBasic.Collection
+    Dim m_FieldInfos As New Microsoft.VisualBasic.Collection
 End Class
