@@ -11,9 +11,16 @@ Public Class ProgramFixture
     Public ReadOnly Port As Integer
     Public ReadOnly DataFolder As String
     Private ReadOnly server As Process
+    Private ReadOnly windowManager As Process
 
     Public Sub New()
         Dim root = RepositoryRoot()
+        ' A window manager on the test display: without one Mono knows no active window, and the screens that place
+        ' themselves by Form.ActiveForm (Form25, Form38, Form39, Form46, Form47) cannot open.
+        windowManager = Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        windowManager.BeginErrorReadLine()
+        windowManager.BeginOutputReadLine()
+        Threading.Thread.Sleep(500)
         DataFolder = Path.Combine(Path.GetTempPath(), "drarador-tests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(DataFolder)
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("NTLM_USER_FILE")) Then
@@ -164,10 +171,12 @@ Public Class ProgramFixture
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            server.Kill()
-        Catch ex As InvalidOperationException
-        End Try
+        For Each p In {server, windowManager}
+            Try
+                p.Kill()
+            Catch ex As InvalidOperationException
+            End Try
+        Next
     End Sub
 End Class
 
