@@ -204,9 +204,8 @@ Public Class Form141
             ComboBox14.Enabled = True
             If bas253 = "" Then
 
-                ' When no plant is stored, the first item is used. This needs lod_c14 to have
-                ' added at least one item, or Items(0) throws.
-                ComboBox14.Text = ComboBox14.Items.Item(0)
+                ' When no plant is stored, the first item is used, if lod_c14 added one.
+                If ComboBox14.Items.Count > 0 Then ComboBox14.Text = ComboBox14.Items.Item(0)
             Else
                 ComboBox14.Text = bas253
             End If

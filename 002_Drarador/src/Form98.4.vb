@@ -294,6 +294,8 @@ Partial Public Class Form98
     Private Sub DataGrid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Enter
 
         Dim cln, rown As Integer
+        ' Windows' DataGrid adds the new row of an empty list as it takes the focus; Mono's does not.
+        If BindingContext(DataGrid1.DataSource).Count = 0 Then BindingContext(DataGrid1.DataSource).AddNew()
         cln = DataGrid1.CurrentCell.ColumnNumber
         rown = DataGrid1.CurrentCell.RowNumber
 
