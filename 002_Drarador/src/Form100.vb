@@ -76,6 +76,8 @@ Public Class Form100
         If kk2 < 0 Then
             MsgBox("عذراً يجب تعريف مستودعات ", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
             Dim f10 As New Form62
+            ' Mono's Show reads the handle of a maximized form after its Load, which Close has disposed of.
+            WindowState = FormWindowState.Normal
             Me.Close()
             stor = 1
             f10.Show()

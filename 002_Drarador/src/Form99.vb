@@ -121,6 +121,8 @@ Public Class Form99
         If kk2 < 0 Then
             MsgBox("عذراً يجب تعريف مستودعات ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             Dim ff1 = New Form62
+            ' Mono's Show reads the handle of a maximized form after its Load, which Close has disposed of.
+            WindowState = FormWindowState.Normal
             Me.Close()
             stor = 1
             ff1.Show()
