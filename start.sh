@@ -5,7 +5,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 home=${DRARADOR_HOME:-$HOME/.drarador}
 port=${DRARADOR_SQL_PORT:-14330}
-for p in mono-complete xvfb xauth gss-ntlmssp; do dpkg -s "$p" >/dev/null 2>&1 || missing="${missing:-} $p"; done
+for p in mono-complete xvfb xauth gss-ntlmssp openbox; do dpkg -s "$p" >/dev/null 2>&1 || missing="${missing:-} $p"; done
 [ -z "${missing:-}" ] || { apt-get update -q >/dev/null && apt-get install -y -q $missing >/dev/null; }
 dotnet build stubs/SqlServer/SqlServer.vbproj -nologo -v q -clp:NoSummary
 dotnet build 002_Drarador/src/Drarador.vbproj -nologo -v q -clp:NoSummary
@@ -36,4 +36,6 @@ def setting(key, name, value, always=True):
 setting("software/vb and vba program settings/drarador2004/karim_nader", "Server", sys.argv[1])
 setting("control panel/international", "iCalendarType", "1", always=False)
 PY
-xvfb-run -a -s "-screen 0 1366x768x24" "$@" mono 002_Drarador/src/bin/Debug/net48/Drarador.exe
+# A window manager (openbox) runs on the display: without one Mono knows no active window, and the screens that
+# place themselves by Form.ActiveForm can't open.
+xvfb-run -a -s "-screen 0 1366x768x24" "$@" sh -c 'openbox & exec mono 002_Drarador/src/bin/Debug/net48/Drarador.exe'
