@@ -52,7 +52,7 @@ Public Class Form76
             Me.hamzaphpTableAdapter.Connection = New System.Data.SqlClient.SqlConnection(Drarador.Module1.CSUD)
             Me.Drarador_phqrTableAdapter.Connection = New System.Data.SqlClient.SqlConnection(Drarador.Module1.CSUD)
 
-            Me.caltevikTableAdapter.SelectCommand(0).CommandText = "SELECT * FROM caltevik where jalronor40 = @tarkhname order by serial "
+            Me.caltevikTableAdapter.SelectCommand(0).CommandText = "SELECT * FROM caltevik where hamza40 = @tarkhname order by serial "
             ' Clearing first stops repeated runs from adding a second @tarkhname parameter.
             Me.caltevikTableAdapter.SelectCommand(0).Parameters.Clear()
             ' Appending "" turns a Nothing date into an empty string, so the query gets a string
