@@ -286,7 +286,7 @@ Partial Public Class Form263
             TextBox9.Text = ""
 
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             ' add_fa11 is "0" only while ComboBox6 is being set below and becomes "1" right after,
             ' so keep the price tier assignment between these two writes.
             add_fa11 = "0"

@@ -409,7 +409,7 @@ Partial Public Class Form263
                         End If
 
                         ComboBox4.Text = data_row15.Item("opp_aco")
-                        DateTimePicker1.Text = data_row15.Item("bdate")
+                        DateTimePicker1.Value = DateTime.Parse(data_row15.Item("bdate"))
 
                         If close_lan = "1" Or close_lan = "3" Then
                             ComboBox6.Text = data_row15.Item("ppu2")
@@ -455,7 +455,7 @@ Partial Public Class Form263
                         Label2.Text = data_row15.Item("ppu5")
                         doo_103 = 2
                         TextBox17.Text = data_row15.Item("price")
-                        DateTimePicker2.Text = data_row15.Item("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15.Item("bill4"))
                         TextBox4.Text = data_row15.Item("bill13")
 
                         ' bill43 names a table, and an empty name falls back to bas249. Otherwise
@@ -616,8 +616,8 @@ Partial Public Class Form263
                             TextBox35.Visible = False
                         End If
 
-                        DateTimePicker4.Text = data_row15.Item("bill37")
-                        DateTimePicker3.Text = data_row15.Item("bill38")
+                        DateTimePicker4.Value = DateTime.Parse(data_row15.Item("bill37"))
+                        DateTimePicker3.Value = DateTime.Parse(data_row15.Item("bill38"))
                         TextBox11.Text = data_row15.Item("bill34")
                         TextBox12.Text = data_row15.Item("bill35")
                         TextBox13.Text = data_row15.Item("bill36")

@@ -550,10 +550,9 @@ Partial Public Class Form263
 
             If bas13 = "0" Then
                 ' The index refers to the order of the input languages installed on the
-                ' machine. Item(1) throws when only one is installed, which stops the
-                ' remaining setup.
+                ' machine. With only one installed, the current language stays.
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages.Item(0)
-            ElseIf bas13 = "1" Then
+            ElseIf bas13 = "1" And InputLanguage.InstalledInputLanguages.Count > 1 Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages.Item(1)
             End If
 
