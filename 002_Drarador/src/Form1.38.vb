@@ -909,6 +909,7 @@ Partial Public Class Form1
             insert_table2331("drarador023")
             insert_table400_s("drarador025")
             insert_table026("drarador026")
+            tahdith89()
             insert_table_lib27("drarador027")
             insert_table02886("drarador028")
             insert_table026("drarador029")
