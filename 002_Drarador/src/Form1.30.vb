@@ -401,7 +401,7 @@ Partial Public Class Form1
             If bas750 = "1" Then
                 Dim myform As New form253()
                 myform.Show()
-            ElseIf bas653 = 1 Then
+            ElseIf bas653 = "1" Then
                 If bas785 = "1" Then
                     Dim myform2 As New Form251()
                     myform2.Show()

@@ -885,6 +885,7 @@ Partial Public Class Form1
             insert_photop("hamzaphp")
             insert_photo2("hamzaph1")
             insert_photop1("hamzaphp1")
+            insert_photo_r04("drarador_phqr")
             insert_photo_r("lib_add")
             insert_photo_r("lib_ph")
             insert_photo_r("drarador_ph")

@@ -67,7 +67,7 @@ Public Class ReportTests
     End Sub
 
     ' Account reports > account balances: a new account typed, all balances (zero ones too) shown, Print opens the preview.
-    <Fact(Skip:="a new company has no drarador_phqr (made by tahdith199, or by the invoice print once its delete fails), so the preview's fill stops before its rows are shown; passes once the table exists")>
+    <Fact>
     Public Sub AccountBalancesPrintShowsTheAccountRow()
         Dim f = program.MainForm()
         Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}, dialogs As New PrintDialogs
