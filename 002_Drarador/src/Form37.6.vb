@@ -196,6 +196,8 @@ Partial Public Class Form37
         If reselbox = "" Then
             MsgBox("لا يوجد لديك فرع افتراضي الرجاء ضبط خيارات الفواتير", MsgBoxStyle.DefaultButton1 + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
             ' Exit Sub stops the rest of Load from running after Close.
+            ' Mono's Show reads the handle of a maximized form after its Load, which Close has disposed of.
+            WindowState = FormWindowState.Normal
             Me.Close()
             Exit Sub
         End If

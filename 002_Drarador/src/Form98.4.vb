@@ -299,7 +299,8 @@ Partial Public Class Form98
         cln = DataGrid1.CurrentCell.ColumnNumber
         rown = DataGrid1.CurrentCell.RowNumber
 
-        If rown = 0 And DataGrid1.Item(rown, 0).ToString() = "" Then
+        ' The defaults take the first account prepared for a new voucher (ListBox5 is filled only then).
+        If rown = 0 And DataGrid1.Item(rown, 0).ToString() = "" And ListBox5.Items.Count > 0 Then
 
             DataGrid1.Item(rown, 0) = 0
             DataGrid1.Item(rown, 1) = 0
