@@ -17,11 +17,16 @@ Public Class FormEventsATests
         Me.output = output
     End Sub
 
-    ' Closes every screen the test opened (previews included).
+    ' Closes every screen the test opened (previews included) and takes the user's saved settings again (as the
+    ' invoice options do on closing), so that no setting a test gave stays for the next.
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each x In Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(o) Not TypeOf o Is Form1).ToList()
             x.Close()
+            If Not x.IsDisposed Then x.Dispose()
         Next
+        Using options As New Form72
+            options.Lod_vale1(user_name)
+        End Using
         boxes.Dispose()
         For Each t In boxes.Texts
             output.WriteLine("message: " & t)
@@ -166,8 +171,8 @@ Public Class FormEventsATests
         ForgetAccount("مورد المرتجع  -9951")
     End Sub
 
-    ' Form62 saves an item card; Form80 (opening stock), once the invoice options (Form72) show its item-code column,
-    ' fills a line typed with the item's code.
+    ' Form62 saves an item card; Form80 (opening stock), while the invoice options (Form72) show its item-code column
+    ' and take the first input language (a new company's user has neither), fills a line typed with the item's code.
     <Fact>
     Public Sub Form62_SavesTheItem_Form80_CellEndEdit_FillsTheLine()
         AddBranch("الرئيسي")
@@ -181,7 +186,7 @@ Public Class FormEventsATests
         Dim options = Open(Of Form72)("ButtonItem1302")
         options.CheckBox270.Checked = True
         options.TextBox240.Text = "120"
-        options.Close()
+        options.RadioButton24.Checked = True
         mony = AddAccount("رأس مال أول المدة", "9202")
         m_fm = goods
         Dim f = Open(Of Form80)("ButtonItem0408")
@@ -192,14 +197,16 @@ Public Class FormEventsATests
     End Sub
 
     ' Form74 (manufacturing) lists the items containing / starting with the text; Form66 (transfer) the item's stores.
+    ' Items go by their Arabic names (bas138 0 in the invoice options; a new company's user has none).
     <Fact>
     Public Sub Form74_RadioButtons_FilterTheItems_Form66_CheckBox1_ListsTheStores()
+        bas138 = "0"
         Dim goods = AddAccount("بضاعة التصنيع", "9901", 3)
-        AddItemOrStore("C301", "قلم أزرق", goods)
-        AddItemOrStore("C302", "علبة قلم", goods)
+        AddItemOrStore("C301", "حبر أزرق", goods)
+        AddItemOrStore("C302", "علبة حبر", goods)
         AddItemOrStore(Nothing, "مستودع التصنيع")
         Dim f74 = Open(Of Form74)("ButtonItem0410")
-        TypeCell(f74.DataGridView1, 0, 1, "قلم")
+        TypeCell(f74.DataGridView1, 0, 1, "حبر")
         Assert.True(f74.GroupBox3.Visible)
         f74.RadioButton6.Checked = True
         Assert.Equal(2, f74.ListView1.Items.Count)

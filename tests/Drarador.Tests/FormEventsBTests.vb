@@ -207,17 +207,18 @@ Public Class FormEventsBTests
 
     ' Runs the steps with the invoice options' accounts (sales, discount, transport, receivables, cash box, the
     ' goods-out invoice's credit account, the return's trading accounts) linked to the sales account, as the invoice
-    ' options set them, and as they were again after.
+    ' options set them, and the quote's options that a new company's user has empty (bas334, bas338) at 0, and as
+    ' they were again after.
     Private Shared Sub WithAccounts(steps As Action)
         Dim acc = CStr(Rows("select * from treetable where anumber = '3'").Single()("acom"))
-        Dim was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas656, bas410, bas411, bas412, bas413}
+        Dim was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas656, bas410, bas411, bas412, bas413, bas334, bas338}
         m_sel = acc : m_sdis_s = acc : m_tran_s = acc : d_payment = acc : selbox = acc : bas656 = acc
-        bas410 = acc : bas411 = acc : bas412 = acc : bas413 = acc
+        bas410 = acc : bas411 = acc : bas412 = acc : bas413 = acc : bas334 = "0" : bas338 = "0"
         Try
             steps()
         Finally
             m_sel = was(0) : m_sdis_s = was(1) : m_tran_s = was(2) : d_payment = was(3) : selbox = was(4) : bas656 = was(5)
-            bas410 = was(6) : bas411 = was(7) : bas412 = was(8) : bas413 = was(9)
+            bas410 = was(6) : bas411 = was(7) : bas412 = was(8) : bas413 = was(9) : bas334 = was(10) : bas338 = was(11)
         End Try
     End Sub
 
@@ -236,6 +237,7 @@ Public Class FormEventsBTests
             Finally
                 For Each x In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
                     x.Close()
+                    If Not x.IsDisposed Then x.Dispose()
                 Next
             End Try
         End Using

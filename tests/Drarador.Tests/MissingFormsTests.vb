@@ -103,12 +103,12 @@ Public Class MissingFormsTests
         Const name = "مورد جديد"
         Using boxes As New MessageBoxes With {.Reply = DialogResult.Yes}
             Dim invoice = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+            Dim seen As String = Nothing, account As Form102 = Nothing
             Try
-                Dim seen As String = Nothing, account As Form102 = Nothing
                 WhenShown(Of Form102)(Sub(dialog)
                                           account = dialog
                                           seen = dialog.TextBox2.Text
-                                          dialog.TextBox1.Text = "9901"
+                                          dialog.TextBox1.Text = "9991"
                                           boxes.Reply = DialogResult.OK
                                           dialog.ToolStripButton2.PerformClick()
                                           dialog.Close()
@@ -118,9 +118,9 @@ Public Class MissingFormsTests
                 Assert.Equal(name, seen)
                 Assert.Equal(1, Rows("select * from treetable where aname = @p", name).Count)
                 Assert.Equal("", new_name10)
-                ' A closed dialog stays undisposed; Mono would finalize it, with its message box, at exit and crash.
-                account.Dispose()
             Finally
+                ' A closed dialog stays undisposed; Mono would finalize it, with its message box, at exit and crash.
+                If account IsNot Nothing Then account.Dispose()
                 invoice.Close()
             End Try
         End Using
