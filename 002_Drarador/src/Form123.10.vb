@@ -345,14 +345,10 @@ Partial Public Class Form123
         data_set3 = New DataSet
         data_adapter3.Fill(data_set3)
         kk3 = data_set3.Tables(0).Rows.Count - 1
-        ' The extra first entry is added only inside the loop. With no rows in drarador026 the
-        ' list stays empty and Items(0) below throws.
+        Me.ComboBox12.Items.Add("كل الفروع")
         For i = 0 To kk3
 
             data_row3 = data_set3.Tables(0).Rows(i)
-            If i = 0 Then
-                Me.ComboBox12.Items.Add("كل الفروع")
-            End If
             Me.ComboBox12.Items.Add(data_row3("taa01"))
 
         Next
