@@ -23,6 +23,7 @@ Partial Public Class Form72
             If bas100 = "2" Then RadioButton40.Checked = True
             CheckBox7.Checked = (bnscub = "1")
             CheckBox9.Checked = (bas10 = "1")
+            CheckBox128.Checked = (bas94 = "1")
             CheckBox29.Checked = (bas101 = "1")
             CheckBox27.Checked = (bas103 = "1")
             CheckBox25.Checked = (bunshow = "1")
@@ -153,19 +154,19 @@ Partial Public Class Form72
             CheckBox143.Checked = (bas663 = "1")
             If bas790 = "1" Then RadioButton142.Checked = True
             If bas790 = "2" Then RadioButton143.Checked = True
-            If bas26 = 1 Then RadioButton33.Checked = True
-            If bas26 = 2 Then RadioButton34.Checked = True
-            If bas26 = 4 Then RadioButton37.Checked = True
-            If bas26 = 0 Then RadioButton38.Checked = True
-            If bas26 = 5 Then RadioButton39.Checked = True
-            If bas26 = 6 Then RadioButton53.Checked = True
-            If bas26 = 7 Then RadioButton114.Checked = True
+            If bas26 = "1" Then RadioButton33.Checked = True
+            If bas26 = "2" Then RadioButton34.Checked = True
+            If bas26 = "4" Then RadioButton37.Checked = True
+            If bas26 = "0" Then RadioButton38.Checked = True
+            If bas26 = "5" Then RadioButton39.Checked = True
+            If bas26 = "6" Then RadioButton53.Checked = True
+            If bas26 = "7" Then RadioButton114.Checked = True
             If bas431 = "1" Then RadioButton75.Checked = True
             If bas431 = "2" Then RadioButton74.Checked = True
-            If bas431 = 4 Then RadioButton73.Checked = True
+            If bas431 = "4" Then RadioButton73.Checked = True
             If bas431 = "0" Then RadioButton72.Checked = True
-            If bas431 = 5 Then RadioButton71.Checked = True
-            If bas431 = 6 Then RadioButton70.Checked = True
+            If bas431 = "5" Then RadioButton71.Checked = True
+            If bas431 = "6" Then RadioButton70.Checked = True
             If bas32 = "0" Then RadioButton35.Checked = True
             If bas32 = "1" Then RadioButton36.Checked = True
             If bas432 = "0" Then RadioButton76.Checked = True
@@ -175,8 +176,8 @@ Partial Public Class Form72
             If bas549 = "1" Then RadioButton93.Checked = True
             If bas549 = "2" Then RadioButton92.Checked = True
             If bas348 = "0" Then RadioButton62.Checked = True
-            If bas348 = 5 Then RadioButton61.Checked = True
-            If bas348 = 6 Then RadioButton54.Checked = True
+            If bas348 = "5" Then RadioButton61.Checked = True
+            If bas348 = "6" Then RadioButton54.Checked = True
             CheckBox130.Checked = (bdnshow = "1")
             CheckBox125.Checked = (bpshow = "1")
             If bas9 = "0" Then RadioButton46.Checked = True
@@ -274,37 +275,37 @@ Partial Public Class Form72
             CheckBox260.Checked = (bas646 = "1")
             CheckBox262.Checked = (bas651 = "1")
             CheckBox224.Checked = (rssshow = "1")
-            If bas632 = 1 Then RadioButton112.Checked = True
-            If bas632 = 2 Then RadioButton113.Checked = True
-            If bas632 = 3 Then RadioButton111.Checked = True
-            CheckBox270.Checked = (bas683 = 1)
-            CheckBox259.Checked = (bas686 = 1)
-            CheckBox274.Checked = (bas689 = 1)
-            CheckBox238.Checked = (bas692 = 1)
-            CheckBox272.Checked = (bas695 = 1)
-            CheckBox286.Checked = (bas779 = 1)
-            CheckBox229.Checked = (bas697 = 1)
-            CheckBox242.Checked = (bas699 = 1)
-            CheckBox257.Checked = (bas702 = 1)
-            CheckBox271.Checked = (bas704 = 1)
-            CheckBox231.Checked = (bas706 = 1)
-            If bas708 = 1 Then RadioButton119.Checked = True
-            If bas708 = 2 Then RadioButton120.Checked = True
-            If bas708 = 3 Then RadioButton118.Checked = True
-            If bas711 = 1 Then RadioButton122.Checked = True
-            If bas711 = 2 Then RadioButton123.Checked = True
-            If bas711 = 3 Then RadioButton121.Checked = True
+            If bas632 = "1" Then RadioButton112.Checked = True
+            If bas632 = "2" Then RadioButton113.Checked = True
+            If bas632 = "3" Then RadioButton111.Checked = True
+            CheckBox270.Checked = (bas683 = "1")
+            CheckBox259.Checked = (bas686 = "1")
+            CheckBox274.Checked = (bas689 = "1")
+            CheckBox238.Checked = (bas692 = "1")
+            CheckBox272.Checked = (bas695 = "1")
+            CheckBox286.Checked = (bas779 = "1")
+            CheckBox229.Checked = (bas697 = "1")
+            CheckBox242.Checked = (bas699 = "1")
+            CheckBox257.Checked = (bas702 = "1")
+            CheckBox271.Checked = (bas704 = "1")
+            CheckBox231.Checked = (bas706 = "1")
+            If bas708 = "1" Then RadioButton119.Checked = True
+            If bas708 = "2" Then RadioButton120.Checked = True
+            If bas708 = "3" Then RadioButton118.Checked = True
+            If bas711 = "1" Then RadioButton122.Checked = True
+            If bas711 = "2" Then RadioButton123.Checked = True
+            If bas711 = "3" Then RadioButton121.Checked = True
             CheckBox18.Checked = (bas713 = "1")
             CheckBox19.Checked = (bas714 = "1")
             CheckBox247.Checked = (bas729 = "1")
             CheckBox280.Checked = (bas760 = "1")
             CheckBox76.Checked = (bas717 = "1")
-            CheckBox289.Checked = (fnumshow = 1)
-            CheckBox276.Checked = (bas337 = 1)
+            CheckBox289.Checked = (fnumshow = "1")
+            CheckBox276.Checked = (bas337 = "1")
             CheckBox4.Checked = (bas747 = "1")
-            If bas548 = 1 Then RadioButton115.Checked = True
-            If bas548 = 2 Then RadioButton116.Checked = True
-            If bas548 = 3 Then RadioButton117.Checked = True
+            If bas548 = "1" Then RadioButton115.Checked = True
+            If bas548 = "2" Then RadioButton116.Checked = True
+            If bas548 = "3" Then RadioButton117.Checked = True
             CheckBox222.Checked = (bas595 = "1")
             CheckBox105.Checked = (bas775 = "1")
             CheckBox190.Checked = (bas776 = "1")
@@ -686,6 +687,12 @@ Partial Public Class Form72
             ComboBox49.Text = bas406
             ComboBox35.Text = bas188
             ComboBox9.Text = bas2
+            ' The six rows Label7 reads back: an order type of ComboBox59 and its default price (bas754 to bas759).
+            DataGridView7.Rows.Clear()
+            Dim prices() As String = {bas754, bas755, bas756, bas757, bas758, bas759}
+            For n As Integer = 0 To 5
+                DataGridView7.Rows.Add(ComboBox59.Items(n), prices(n))
+            Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5425")
         Finally

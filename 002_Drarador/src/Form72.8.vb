@@ -150,6 +150,8 @@ Partial Public Class Form72
             Update_record27("basics2", "uname", userg, "bas775", bas775, "bas776", bas776, "bas777", bas777, "bas778", bas778)
 
             ProgressBar1.Value = 85
+            ' CheckBox128's handler is attached to no event: run here, it gives bas94 (a number, for Update_record7) from the box.
+            CheckBox128_CheckedChanged(sender, e)
             Update_record7("basics", userg, bas91, bas92, bas93, bas94, bas95, bas96, bas97, bas98, bas99, bas100, bas101, bas102, bas103, bas104, bas105, bas106, bas107, bas108, bas109, bas110, bas111, bas112, bas113, bas114, bas115, bas116, bas117, bas118, bas119, bas120, bas121, bas122, bas123, bas124, bas125, bas126, bas127, bas128, bas129, bas130, bas131, bas132, bas133)
             ' reselbox, the ComboBox54 text read at the start, is the last value written here.
             Update_record9("basics", userg, bas147, bas148, bas149, bas150, bas151, bas152, bas153, bas154, bas155, bas156, bas157, bas158, bas164, bas165, bas166, bas167, bas168, bas169, bas170, bas171, bas172, bas173, bas174, bas175, bas176, bas177, bas178, bas179, bas180, bas181, bas182, bas163, bas183, bas184, bas162, bas185, bas186, bas187, bas188, bas160, bas189, bas190, bas191, bas161, bas192, bas193, bas194, bas195, bas196, bas197, bas198, bas199, bas200, bas201, bas202, bas203, bas204, bas205, bas206, bas207, bas208, bas209, bas210, bas211, bas212, bas213, bas214, bas215, bas216, bas217, bas218, bas219, bas220, bas221, bas222, bas223, bas224, bas225, bas238, bas226, bas227, bas228, bas229, bas230, bas231, bas232, bas233, bas234, bas235, bas236, bas237, bas239, bas137, bas16, reselbox)
