@@ -10,7 +10,7 @@ Public Class ReportTests
 
     ' Invoices > sales invoice: a line of an item entered and saved, the invoice brought back by its number and printed;
     ' the preview shows the staged line (item, quantity). The accounts, the invoice accounts of the settings screen
-    ' (Form72) and the item card (Form62) are made first, as a user does.
+    ' (Form72, saved) and the item card (Form62) are made first, as a user does.
     <Fact>
     Public Sub SalesInvoicePrintShowsTheInvoiceLine()
         Dim f = program.MainForm()
@@ -23,12 +23,16 @@ Public Class ReportTests
             Next
             Dim settings = Open("Form72", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1302"))
             For Each a In {"TextBox11|مبيعات  -1001", "TextBox12|الحسم الممنوح  -1003", "TextBox15|مصاريف نقل المبيعات  -1004",
-                           "TextBox16|الصندوق  -131", "TextBox17|العملاء  -132"}
+                           "TextBox16|الصندوق  -131", "TextBox17|العملاء  -132", "TextBox36|بضاعة آخر مدة  -1005"}
                 Dim p = a.Split("|"c)
                 Dim box = Ctl(Of TextBox)(settings, p(0))
                 box.Text = p(1)
                 box.GetType().GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
             Next
+            ' Save (Label7) writes the options to the user's settings rows, which the options screen reloads on closing.
+            Dim save = Ctl(Of Label)(settings, "Label7")
+            save.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(save, {EventArgs.Empty})
+            Assert.True(boxes.Texts.Contains("لقد تم حفظ التعديلات الحالية بنجاح"), "not saved: " & String.Join(" // ", boxes.Texts))
             settings.Close()
             Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
             Ctl(Of TextBox)(card, "TextBox5").Text = "Main"
