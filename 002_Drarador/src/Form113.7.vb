@@ -213,7 +213,7 @@ Partial Public Class Form113
             Try
                 DateTimePicker1.Text = data_row12.Item("tdate")
             Catch ex As Exception
-                DateTimePicker1.Text = Now
+                DateTimePicker1.Value = Now
 
 
             End Try

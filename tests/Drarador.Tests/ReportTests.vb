@@ -16,14 +16,14 @@ Public Class ReportTests
         Dim f = program.MainForm()
         Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}, dialogs As New PrintDialogs
             ReportWizard(f)
-            For Each a In {"1001|مبيعات|متاجرة", "1003|الحسم الممنوح|أرباح وخسائر", "1004|مصاريف نقل المبيعات|أرباح وخسائر",
-                           "131|الصندوق|ميزانية", "132|العملاء|ميزانية", "1005|بضاعة آخر مدة|متاجرة"}
+            For Each a In {"1001|مبيعات|متاجرة", "1003|الحسم الممنوح|أرباح وخسائر", "1006|مصاريف نقل المبيعات|أرباح وخسائر",
+                           "131|الصندوق|ميزانية", "132|العملاء|ميزانية", "1007|بضاعة أول مدة|متاجرة"}
                 Dim p = a.Split("|"c)
                 NewAccount(f, p(0), p(1), p(2))
             Next
             Dim settings = Open("Form72", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1302"))
-            For Each a In {"TextBox11|مبيعات  -1001", "TextBox12|الحسم الممنوح  -1003", "TextBox15|مصاريف نقل المبيعات  -1004",
-                           "TextBox16|الصندوق  -131", "TextBox17|العملاء  -132", "TextBox36|بضاعة آخر مدة  -1005"}
+            For Each a In {"TextBox11|مبيعات  -1001", "TextBox12|الحسم الممنوح  -1003", "TextBox15|مصاريف نقل المبيعات  -1006",
+                           "TextBox16|الصندوق  -131", "TextBox17|العملاء  -132", "TextBox36|بضاعة أول مدة  -1007"}
                 Dim p = a.Split("|"c)
                 Dim box = Ctl(Of TextBox)(settings, p(0))
                 box.Text = p(1)
