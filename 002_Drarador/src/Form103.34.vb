@@ -470,7 +470,7 @@ Partial Public Class Form103
                         doo_103 = 2
                         TextBox17.Text = data_row15.Item("price")
 
-                        DateTimePicker2.Text = data_row15.Item("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15.Item("bill4"))
                         TextBox4.Text = data_row15.Item("bill13")
                         mtgh4 = data_row15.Item("bill43")
                         Dim ar As String
@@ -629,7 +629,7 @@ Partial Public Class Form103
                             TextBox35.Visible = False
                         End If
                         DateTimePicker4.Text = data_row15.Item("bill37")
-                        DateTimePicker3.Text = data_row15.Item("bill38")
+                        DateTimePicker3.Value = DateTime.Parse(data_row15.Item("bill38"))
                         TextBox11.Text = data_row15.Item("bill34")
                         TextBox12.Text = data_row15.Item("bill35")
                         TextBox13.Text = data_row15.Item("bill36")

@@ -811,7 +811,7 @@ Public Class Form11
                         ComboBox4.Text = data_row3("taa26")
                         ComboBox6.Text = data_row3("taa27")
                         ComboBox5.Text = data_row3("taa28")
-                        DateTimePicker1.Text = data_row3("taa29")
+                        DateTimePicker1.Value = DateTime.Parse(data_row3("taa29"))
                         Label18.Text = data_row3("taa29")
 
                         ' The grid is cleared after the header fields are set and before any

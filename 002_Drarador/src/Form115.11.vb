@@ -271,7 +271,7 @@ Partial Public Class Form115
 
                         TextBox17.Text = data_row15("price")
 
-                        DateTimePicker2.Text = data_row15("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15("bill4"))
 
                         '_________________________________Start إضافة سجل الفاتورة المراجعة  _____________________________
                         Dim conv_date As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")

@@ -499,10 +499,10 @@ Public Class Form127
                 ComboBox2.Text = data_row3.Item("taa09")
                 ComboBox4.Text = data_row3.Item("taa10")
                 ComboBox7.Text = data_row3.Item("taa11")
-                DateTimePicker1.Text = data_row3.Item("taa12")
-                DateTimePicker3.Text = data_row3.Item("taa13")
+                DateTimePicker1.Value = DateTime.Parse(data_row3.Item("taa12"))
+                DateTimePicker3.Value = DateTime.Parse(data_row3.Item("taa13"))
                 TextBox4.Text = data_row3.Item("taa14")
-                DateTimePicker2.Text = data_row3.Item("taa15")
+                DateTimePicker2.Value = DateTime.Parse(data_row3.Item("taa15"))
                 TextBox7.Text = data_row3.Item("taa18")
                 ComboBox5.Text = data_row3.Item("taa19")
                 ComboBox6.Text = data_row3.Item("taa20")
@@ -906,8 +906,8 @@ Public Class Form127
             ComboBox6.Text = data_row15.Item("taa100")
             ComboBox7.Text = data_row15.Item("taa42")
             TextBox7.Text = data_row15.Item("taa01")
-            DateTimePicker1.Text = data_row15.Item("taa15")
-            DateTimePicker3.Text = data_row15.Item("taa15")
+            DateTimePicker1.Value = DateTime.Parse(data_row15.Item("taa15"))
+            DateTimePicker3.Value = DateTime.Parse(data_row15.Item("taa15"))
         End If
         ListView9.Visible = False
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class Form130
             ' The invoice date and time are reset to the current moment on every save or edit,
             ' before the dates below are formatted.
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
 
             If demo1 = 1 Then
                 Call c_demm("drarador36")

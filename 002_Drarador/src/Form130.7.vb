@@ -136,9 +136,7 @@ Partial Public Class Form130
             End If
 
             DateTimePicker1.Value = Now()
-            ' Now is assigned through the Text property, so it passes through a string conversion,
-            ' unlike DateTimePicker1.Value above.
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             ' Only smony 0, 2, 3, 4 and 5 set a price category. Any other value keeps the previous
             ' ComboBox6 text. As with close_lan, "1" and "3" give the Arabic name and "2" the
             ' English one.

@@ -253,7 +253,7 @@ Partial Public Class Form143
                         Label2.Text = data_row15.Item("ppu5")
                         Label47.Text = data_row15.Item("sum5")
                         TextBox17.Text = data_row15.Item("price")
-                        DateTimePicker2.Text = data_row15.Item("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15.Item("bill4"))
                         TextBox4.Text = data_row15.Item("bill13")
                         ' The pay way shown follows close_lan. The branch on ComboBox1.Text
                         ' further down depends on this value.

@@ -121,8 +121,8 @@ Partial Public Class Form146
                     Label25.Text = data_row18("taa09")
                     Label12.Text = data_row18("taa05")
                     Label24.Text = data_row18("taa25")
-                    DateTimePicker1.Text = Now
-                    DateTimePicker2.Text = Now
+                    DateTimePicker1.Value = Now
+                    DateTimePicker2.Value = Now
                     Label34.Text = data_row18("taa08")
 
                     strsql16 = "select * from libraa01 where taa01 = @taa01 and taa02 = @taa02 "

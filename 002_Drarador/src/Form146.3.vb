@@ -36,8 +36,8 @@ Partial Public Class Form146
                 ' Finally block, so the cursor is restored, but the colouring and numbering below
                 ' are skipped.
                 If (kk2 < 0) Then
-                    DateTimePicker1.Text = Now
-                    DateTimePicker2.Text = Now
+                    DateTimePicker1.Value = Now
+                    DateTimePicker2.Value = Now
                     Label14.Text = ""
                     Label17.Text = ""
                     Label19.Text = ""
@@ -109,8 +109,8 @@ Partial Public Class Form146
                     ' The button is enabled only on this path, where no delivery record is saved
                     ' yet.
                     ToolStripButton2.Enabled = True
-                    DateTimePicker1.Text = Now
-                    DateTimePicker2.Text = Now
+                    DateTimePicker1.Value = Now
+                    DateTimePicker2.Value = Now
                     ComboBox2.Text = data_row2.Item("bill40")
                     Label14.Text = data_row2.Item("bdate")
                     Label17.Text = data_row2.Item("bill37")

@@ -99,8 +99,8 @@ Partial Public Class Form146
                 Label12.Text = ""
                 Label48.Text = ""
                 Label216.Text = ""
-                DateTimePicker1.Text = Now
-                DateTimePicker2.Text = Now
+                DateTimePicker1.Value = Now
+                DateTimePicker2.Value = Now
                 Label34.Text = ""
                 Label1.Text = ""
                 Label7.Text = ""

@@ -248,6 +248,8 @@ Partial Class Form149
         '
         'DateTimePicker3
         '
+        Me.DateTimePicker3.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker3.Location = New System.Drawing.Point(8, 111)
         Me.DateTimePicker3.Name = "DateTimePicker3"
         Me.DateTimePicker3.Size = New System.Drawing.Size(150, 20)
@@ -309,6 +311,8 @@ Partial Class Form149
         '
         'DateTimePicker1
         '
+        Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(114, 523)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
@@ -316,6 +320,8 @@ Partial Class Form149
         '
         'DateTimePicker2
         '
+        Me.DateTimePicker2.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker2.Location = New System.Drawing.Point(270, 523)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
@@ -330,6 +336,8 @@ Partial Class Form149
         '
         'DateTimePicker4
         '
+        Me.DateTimePicker4.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker4.Location = New System.Drawing.Point(582, 523)
         Me.DateTimePicker4.Name = "DateTimePicker4"
         Me.DateTimePicker4.Size = New System.Drawing.Size(150, 20)

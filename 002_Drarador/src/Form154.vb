@@ -627,9 +627,9 @@ Public Class Form154
                 ' Setting the picker fires ValueChanged, which recomputes Label2. The next line
                 ' then overwrites Label2 with the stored Hijri text, so the stored value is what
                 ' shows.
-                DateTimePicker1.Text = data_row5.Item("taa10")
+                DateTimePicker1.Value = DateTime.Parse(data_row5.Item("taa10"))
                 Label2.Text = data_row5.Item("taa11")
-                DateTimePicker2.Text = data_row5.Item("taa12")
+                DateTimePicker2.Value = DateTime.Parse(data_row5.Item("taa12"))
                 Label23.Text = data_row5.Item("taa13")
                 ComboBox4.Text = data_row5.Item("taa14")
                 TextBox4.Text = data_row5.Item("taa15")

@@ -475,7 +475,7 @@ Public Class Form158
                 ToolStripLabel5.Visible = False
                 ' Setting the date fires ValueChanged, which recomputes Label15. A stored taa24 is
                 ' applied after that, so it wins over the recomputed text.
-                DateTimePicker2.Text = data_row3.Item("taa15")
+                DateTimePicker2.Value = DateTime.Parse(data_row3.Item("taa15"))
                 If data_row3.Item("taa24") = "" Then
                     flip_date()
                 Else
@@ -515,7 +515,7 @@ Public Class Form158
                 ' data_row3 still holds the last voucher shown, so a missing number keeps that
                 ' voucher's date.
                 If data_row3 IsNot Nothing Then
-                    DateTimePicker2.Text = data_row3.Item("taa15")
+                    DateTimePicker2.Value = DateTime.Parse(data_row3.Item("taa15"))
                 End If
                 TextBox8.Text = ""
                 TextBox2.Text = ""

@@ -129,8 +129,8 @@ Partial Public Class Form165
             kk4 = data_set4.Tables(0).Rows.Count - 1
             If kk4 >= 0 Then
                 data_row4 = data_set4.Tables(0).Rows(kk4)
-                Me.DateTimePicker3.Text = data_row4("taa03")
-                Me.DateTimePicker4.Text = data_row4("taa04")
+                Me.DateTimePicker3.Value = DateTime.Parse(data_row4("taa03"))
+                Me.DateTimePicker4.Value = DateTime.Parse(data_row4("taa04"))
             End If
         Catch ex As Exception
             ' Errors are shown to the user and not rethrown, so the form stays open with its

@@ -218,7 +218,7 @@ Partial Public Class Form167
                         Label22.Text = data_row15("bill1")
                         Label2.Text = data_row15("ppu5")
                         TextBox17.Text = data_row15("price")
-                        DateTimePicker2.Text = data_row15("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15("bill4"))
                         mtgh4 = data_row15("bill43")
                         ' An empty bill43 falls back to the bas249 default.
                         If mtgh4 = "" Then

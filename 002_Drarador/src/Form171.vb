@@ -694,7 +694,7 @@ Public Class Form171
                 ToolStripLabel9.Text = data_row3.Item("taa29")
                 ToolStripLabel5.Visible = False
                 TextBox10.Text = data_row3.Item("taa03")
-                DateTimePicker1.Text = data_row3.Item("taa04")
+                DateTimePicker1.Value = DateTime.Parse(data_row3.Item("taa04"))
                 TextBox1.Text = data_row3.Item("taa06")
 
                 DomainUpDown1.Text = data_row3.Item("taa19")

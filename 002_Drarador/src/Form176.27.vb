@@ -299,7 +299,7 @@ Partial Public Class Form176
                         Label47.Text = data_row15("sum5")
                         TextBox4.Text = data_row15("bill60")
 
-                        DateTimePicker2.Text = data_row15("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15("bill4"))
 
                         mtgh4 = data_row15("bill43")
 

@@ -265,7 +265,7 @@ Partial Public Class Form177
             Label2.Text = "0"
             Label3.Text = "0"
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             ToolStripComboBox4.Text = ""
             ToolStripComboBox2.Text = ""
             DomainUpDown1.Text = "1"

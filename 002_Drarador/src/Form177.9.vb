@@ -66,7 +66,7 @@ Partial Public Class Form177
                 ComboBox19.Text = data_row3("taa40")
                 ComboBox10.Text = data_row3("taa38")
                 DateTimePicker1.Text = data_row3("taa27")
-                DateTimePicker2.Text = data_row3("taa28")
+                DateTimePicker2.Value = DateTime.Parse(data_row3("taa28"))
                 TextBox7.Text = data_row3("taa23")
                 TextBox3.Text = data_row3("taa24")
                 ComboBox2.Text = data_row3("taa26")
@@ -170,8 +170,8 @@ Partial Public Class Form177
                 ToolStripLabel3.Text = user_name
                 ToolStripLabel9.Text = ""
                 ToolStripLabel5.Visible = True
-                DateTimePicker1.Text = Now
-                DateTimePicker2.Text = Now
+                DateTimePicker1.Value = Now
+                DateTimePicker2.Value = Now
                 TextBox2.Text = ""
                 ComboBox19.Text = ""
                 TextBox7.Text = ""

@@ -341,7 +341,7 @@ Public Class Form179
                 bba = ToolStripTextBox1.Text
                 ToolStripLabel4.Text = data_row3("taa03")
                 ToolStripLabel5.Visible = False
-                DateTimePicker1.Text = data_row3("taa02")
+                DateTimePicker1.Value = DateTime.Parse(data_row3("taa02"))
                 TextBox1.Text = data_row3("taa04")
                 old_num179 = TextBox1.Text.Trim
                 sertt_lode = data_row3("serial")
@@ -350,7 +350,7 @@ Public Class Form179
                 bba = ToolStripTextBox1.Text
                 ToolStripLabel4.Text = user_name
                 ToolStripLabel5.Visible = True
-                DateTimePicker1.Text = Now()
+                DateTimePicker1.Value = Now()
                 TextBox1.Text = ""
                 sertt_lode = 0
             End If

@@ -506,7 +506,7 @@ e As EventArgs) Handles ToolStripButton2.Click
 
                 ToolStripLabel4.Text = data_row3.Item("taa03")
                 ToolStripLabel5.Visible = False
-                DateTimePicker1.Text = data_row3.Item("taa02")
+                DateTimePicker1.Value = DateTime.Parse(data_row3.Item("taa02"))
                 TextBox1.Text = data_row3.Item("taa04")
                 ComboBox4.Text = data_row3.Item("taa05")
                 ComboBox1.Text = data_row3.Item("taa06")

@@ -126,7 +126,7 @@ Public Class Form197
             ' The ledger's fields must be filled before PerformClick, because the click reads
             ' them.
             namefo.DateTimePicker1.Text = ffdate
-            namefo.DateTimePicker2.Text = Now
+            namefo.DateTimePicker2.Value = Now
             namefo.CheckBox2.Checked = True
             namefo.ToolStripButton1.PerformClick()
         Catch ex As Exception

@@ -131,10 +131,10 @@ Partial Public Class Form205
                 ' The query is ordered by taa01, so the last row wins when several rows share the
                 ' same taa02.
                 data_row4 = data_set4.Tables(0).Rows(kk4)
-                ' Set through Text, so the stored taa03 and taa04 are parsed as date strings. A
+                ' The stored taa03 and taa04 are parsed as date strings. A
                 ' failure is shown in the message box below.
-                DateTimePicker3.Text = data_row4("taa03")
-                DateTimePicker4.Text = data_row4("taa04")
+                DateTimePicker3.Value = DateTime.Parse(data_row4("taa03"))
+                DateTimePicker4.Value = DateTime.Parse(data_row4("taa04"))
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5331")

@@ -108,7 +108,7 @@ Partial Public Class Form213
 
                 DateTimePicker1.Text = data_row7("taa31")
                 Dim oo7 As String = data_row7("taa32")
-                DateTimePicker2.Text = oo7
+                DateTimePicker2.Value = DateTime.Parse(oo7)
                 ' Any value other than "1" leaves the box unchecked.
                 If data_row7("taa33") = "1" Then
                     CheckBox7.Checked = True
@@ -250,8 +250,8 @@ Partial Public Class Form213
                 Label40.Text = ""
 
 
-                DateTimePicker1.Text = Now
-                DateTimePicker2.Text = Now
+                DateTimePicker1.Value = Now
+                DateTimePicker2.Value = Now
 
                 CheckBox7.Checked = True
                 TextBox7.Text = ""

@@ -196,7 +196,7 @@ Partial Public Class Form217
                 ToolStripLabel9.Text = data_row3.Item("taa37")
                 ToolStripLabel5.Visible = False
                 DateTimePicker1.Text = data_row3.Item("taa27")
-                DateTimePicker2.Text = data_row3.Item("taa28")
+                DateTimePicker2.Value = DateTime.Parse(data_row3.Item("taa28"))
                 TextBox2.Text = data_row3.Item("taa38")
                 ComboBox10.Text = data_row3.Item("taa39")
                 TextBox7.Text = data_row3.Item("taa23")

@@ -386,7 +386,7 @@ Public Class Form237
                 ToolStripLabel4.Text = data_row3.Item("taa03")
                 ToolStripLabel5.Visible = False
                 ' taa02 is stored as yyyy/MM/dd text and parsed here by the current culture.
-                DateTimePicker1.Text = data_row3.Item("taa02")
+                DateTimePicker1.Value = DateTime.Parse(data_row3.Item("taa02"))
                 TextBox1.Text = data_row3.Item("taa04")
                 old_num179 = TextBox1.Text.Trim
                 sertt_lode = data_row3.Item("serial")
@@ -396,7 +396,7 @@ Public Class Form237
                 bba = ToolStripTextBox1.Text
                 ToolStripLabel4.Text = user_name
                 ToolStripLabel5.Visible = True
-                DateTimePicker1.Text = Now
+                DateTimePicker1.Value = Now
                 TextBox1.Text = ""
                 sertt_lode = 0
             End If

@@ -312,10 +312,10 @@ Partial Public Class Form240
                 ' If several periods share the same name, the last one in taa01 order supplies the
                 ' dates.
                 data_row4 = data_set4.Tables(0).Rows(kk4)
-                ' The dates are assigned through Text, so they are parsed with the current
+                ' The dates are parsed with the current
                 ' culture's date format.
-                DateTimePicker3.Text = data_row4("taa03")
-                DateTimePicker4.Text = data_row4("taa04")
+                DateTimePicker3.Value = DateTime.Parse(data_row4("taa03"))
+                DateTimePicker4.Value = DateTime.Parse(data_row4("taa04"))
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A5193")

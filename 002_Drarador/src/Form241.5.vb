@@ -206,7 +206,7 @@ Partial Public Class Form241
                         Label47.Text = data_row15("sum5")
                         dooooo = 2
                         TextBox17.Text = data_row15("price")
-                        DateTimePicker2.Text = data_row15("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15("bill4"))
                         Dim thedayy36 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
                         Call Prev(TextBox2.Text.Trim, thedayy36, ComboBox3.Text, now_orderz)
                         If TextBox7.Text = "" Then

@@ -298,7 +298,7 @@ Partial Public Class Form241
             Lode_comb2()
             ComboBox1.Text = repayw
             DateTimePicker1.Value = Now
-            DateTimePicker2.Text = Now
+            DateTimePicker2.Value = Now
             ' rpmony selects the default price level, one name for each value from 0 to 9.
             If rpmony = 0 Then
                 ComboBox6.Text = "مستهلك"

@@ -467,7 +467,7 @@ Partial Public Class Form251
                         Label73.Text = data_row15("bill147")
                         TextBox51.Text = data_row15("bill148")
                         TextBox17.Text = data_row15("price")
-                        DateTimePicker2.Text = data_row15("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15("bill4"))
                         TextBox4.Text = data_row15("bill13")
 
                         mtgh4 = data_row15("bill43")
@@ -618,7 +618,7 @@ Partial Public Class Form251
                             TextBox35.Visible = False
                         End If
                         DateTimePicker4.Text = data_row15("bill37")
-                        DateTimePicker3.Text = data_row15("bill38")
+                        DateTimePicker3.Value = DateTime.Parse(data_row15("bill38"))
                         TextBox11.Text = data_row15("bill34")
                         TextBox12.Text = data_row15("bill35")
                         TextBox13.Text = data_row15("bill36")

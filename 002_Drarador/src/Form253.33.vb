@@ -466,7 +466,7 @@ Partial Public Class form253
                         ' in this method.
                         doo_103 = 2
                         TextBox17.Text = data_row15.Item("price")
-                        DateTimePicker2.Text = data_row15.Item("bill4")
+                        DateTimePicker2.Value = DateTime.Parse(data_row15.Item("bill4"))
                         TextBox4.Text = data_row15.Item("bill13")
 
                         ' mtgh4 keeps the stored bill43 only when the table query succeeds and
@@ -627,7 +627,7 @@ Partial Public Class form253
 
 
                         DateTimePicker4.Text = data_row15.Item("bill37")
-                        DateTimePicker3.Text = data_row15.Item("bill38")
+                        DateTimePicker3.Value = DateTime.Parse(data_row15.Item("bill38"))
 
                         TextBox11.Text = data_row15.Item("bill34")
                         TextBox12.Text = data_row15.Item("bill35")

@@ -433,7 +433,7 @@ Partial Public Class Form256
                 TextBox2.Text = ""
                 TextBox8.Text = ""
                 ComboBox19.Text = ""
-                DateTimePicker1.Text = Now
+                DateTimePicker1.Value = Now
                 Cler_datagrid()
                 Label26.Text = 0
                 Label25.Text = 0

@@ -266,14 +266,14 @@ Partial Public Class Form263
 
                     TextBox17.Text = data_row15.Item("price")
 
-                    DateTimePicker2.Text = data_row15.Item("bill4")
+                    DateTimePicker2.Value = DateTime.Parse(data_row15.Item("bill4"))
                     TextBox4.Text = data_row15.Item("bill13")
 
                     TextBox11.Text = data_row15.Item("bill34")
                     TextBox12.Text = data_row15.Item("bill35")
                     TextBox13.Text = data_row15.Item("bill36")
                     DateTimePicker4.Text = data_row15.Item("bill37")
-                    DateTimePicker3.Text = data_row15.Item("bill38")
+                    DateTimePicker3.Value = DateTime.Parse(data_row15.Item("bill38"))
                     TextBox14.Text = data_row15.Item("bill39")
                     mtgh4 = data_row15.Item("bill43")
                     ' An empty bill43 falls back to bas249.

@@ -322,7 +322,7 @@ Partial Public Class Form4
                 TextBox8.Text = ""
                 TextBox9.Text = ""
                 ComboBox19.Text = ""
-                DateTimePicker1.Text = Now
+                DateTimePicker1.Value = Now
                 Label22.Text = 0
                 Label15.Text = 0
                 Label7.Text = 0

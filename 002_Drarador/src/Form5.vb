@@ -655,13 +655,13 @@ Public Class Form5
                 TextBox1.Text = data_row3("taa10")
                 ComboBox7.Text = data_row3("taa11")
                 Label17.Text = data_row3("taa13")
-                DateTimePicker1.Text = data_row3("taa14")
-                DateTimePicker4.Text = data_row3("taa15")
+                DateTimePicker1.Value = DateTime.Parse(data_row3("taa14"))
+                DateTimePicker4.Value = DateTime.Parse(data_row3("taa15"))
                 ComboBox6.Text = data_row3("taa16")
                 TextBox5.Text = data_row3("taa17")
-                DateTimePicker3.Text = data_row3("taa29")
+                DateTimePicker3.Value = DateTime.Parse(data_row3("taa29"))
                 TextBox10.Text = data_row3("taa41")
-                DateTimePicker2.Text = data_row3("taa34")
+                DateTimePicker2.Value = DateTime.Parse(data_row3("taa34"))
                 ' taa36 holds chh2 as written on save: 1 means the reminder is stopped.
                 If data_row3("taa36") = 1 Then
                     CheckBox2.Checked = True
@@ -691,13 +691,13 @@ Public Class Form5
                 TextBox1.Text = ""
                 ComboBox7.Text = ""
                 Label17.Text = ""
-                DateTimePicker1.Text = Now()
-                DateTimePicker4.Text = Now()
-                DateTimePicker5.Text = Now()
+                DateTimePicker1.Value = Now()
+                DateTimePicker4.Value = Now()
+                DateTimePicker5.Value = Now()
                 ComboBox6.Text = ""
                 TextBox5.Text = ""
-                DateTimePicker3.Text = Now()
-                DateTimePicker2.Text = Now()
+                DateTimePicker3.Value = Now()
+                DateTimePicker2.Value = Now()
                 TextBox10.Text = ""
                 ComboBox4.Text = ""
                 ComboBox5.Text = ""
