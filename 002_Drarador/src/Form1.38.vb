@@ -847,13 +847,11 @@ Partial Public Class Form1
             insert_table("bond3")
             insert_table18("basics")
             insert_table70("basics1")
-            insert_table72("basics2")
             insert_table34("user_gaid")
             insert_table64("mklfa")
             insert_table_d011("strmov")
             insert_table227("bill9")
             insert_table_p("caltevik")
-            insert_table231_25("libraa21")
             insert_table170("billt")
             insert_table2("bill5")
             insert_table223("bill8")
@@ -883,10 +881,6 @@ Partial Public Class Form1
             insert_table_rep("rep1")
             insert_photo("hamzaph")
             insert_photop("hamzaphp")
-            insert_photo2("hamzaph1")
-            insert_photop1("hamzaphp1")
-            insert_photo_r04("drarador_phqr")
-            insert_photo_r("lib_add")
             insert_photo_r("lib_ph")
             insert_photo_r("drarador_ph")
             insert_table_car("cc1")
@@ -899,29 +893,14 @@ Partial Public Class Form1
             insert_table230("drarador003")
             insert_table231_2("drarador004")
             insert_table235("drarador006")
-            Module3.insert_table231("drarador007")
-            Module3.insert_table231("drarador009")
-            insert_tablecomcar("drarador011")
             insert_table_taa("drarador014", 800, 200)
             insert_table234("drarador015")
             insert_table231_6("drarador016")
             insert_table232("drarador018")
             insert_table6("drarador019")
-            insert_table2331("drarador021")
-            insert_table2331("drarador022")
-            insert_table2331("drarador023")
             insert_table400_s("drarador025")
-            insert_table026("drarador026")
-            tahdith89()
-            insert_table_lib27("drarador027")
             insert_table02886("drarador028")
             insert_table026("drarador029")
-            For Each t As String In {"drarador30", "drarador31", "drarador32", "drarador33", "drarador34", "drarador45", "drarador46", "drarador47", "drarador49", "drarador50", "drarador51"}
-                insert_table231_1(t)
-            Next
-            For Each t As String In {"drarador35", "drarador36", "drarador37", "drarador38", "drarador39"}
-                insert_table231_2(t)
-            Next
             insert_table02886("drarador43")
             insert_table231("libraa03")
             insert_table231_3("libraa06")
@@ -930,18 +909,31 @@ Partial Public Class Form1
             For Each t As String In {"libraa11", "libraa13", "libraa14", "libraa15", "libraa16", "libraa19"}
                 insert_table231_4(t)
             Next
-            insert_table_taa("libraa12", 4, 1200)
+            insert_table_taa("libraa12", 10, 1200)
+            insert_table231_4("libraa17")
             insert_table02886("libraa18")
-            For Each t As String In {"libraa20", "libraa22", "libraa23", "libraa24", "libraa25"}
-                insert_table231_20(t)
-            Next
-            insert_table231_60("libraa31")
             insert_table_w1("libraw01")
             insert_table_w1("libraw03")
+            insert_table_w1("libraw02")
+            Form69.insert_table67("hamzatt")
+            Module3.insert_table_tag("drarador012")
+            insert_table_tt("drarador013")
             insert_record_ug(TextBox14.Text.Trim, TextBox13.Text.Trim)
             insert_record3("basics", mony, box, Format(DateTimePicker2.Value, "yyyy/MM/dd"), TextBox8.Text.Trim, TextBox14.Text.Trim, pss1, use_kind, selp, reselp, dpayp, drepayp, selw, reselw, dpayw, repayw, selbox, reselbox, paybox, repaybox, sbar, bbar, rsbar, rbbar, smony, pmony, rsmony, rpmony, bbname, bnshow, bbshow, bbashow, bdnshow, bpshow, bushow, bdshow, bsshow, sbname, snshow, sbshow, sbashow, sdnshow, spshow, sushow, sdshow, ssshow, rbbname, rbnshow, rbbshow, rbbashow, rbdnshow, rbpshow, rbushow, rbdshow, rbsshow, rsbname, rsnshow, rsbshow, rsbashow, rsdnshow, rspshow, rsushow, rsdshow, rssshow, fibname, finshow, fibshow, fibashow, fidnshow, fipshow, fiushow, fidshow, fisshow, bunshow, sunshow, rbunshow, rsunshow, fiunshow, daily_show, track_way, d_payment, fnumshow, snumshow, bnumber_show, rsnumshow, rbnumshow, tb_acou, f_count, sdis, bdis, rsdis, rbdis, m_enable, m_sel, m_buy, m_resel, m_rebuy, m_fdis_b, m_fdis_r, m_sdis_s, m_sdis_r, m_tran_s, m_tran_b, m_tran_rs, m_tran_rb, m_fm, agent_s, b_not, s_not, rb_not, rs_not, f_not, round_data, bond_box, bond_nam, bond_num, bond_note, get_box, get_nam, get_num, get_exbal, get_nobal, get_note, pay_box, pay_nam, pay_num, pay_exbal, pay_nobal, pay_note, bal_box, bal_nam, bal_num, bal_exbal, bal_nobal, bal_note, dai_box, dai_nam, dai_num, dai_exbal, dai_nobal, dai_note, bnscub, snscub, rbnscub, rsnscub, fnscub, use_valid, ver_pp, skb, df, aml, bas1, bas2, bas3, bas5, bas5, bas6, bas7, bas8, bas9, bas10, bas11, bas12, bas13, bas14, bas15, bas16, bas17, bas18, bas19, bas20, bas21, bas22, bas23, bas24, bas25, bas26, bas27, bas28, bas29, bas30, bas31, bas32, bas33, bas34, bas35, bas36, bas37, bas38, bas39, bas40, bas41, bas42, bas43, bas44, bas45, bas46, bas47, bas48, bas49, bas50, bas51, bas52, bas53, bas54, bas55, bas56, bas57, bas58, bas59, bas60, bas61, bas62, bas63, bas64, bas65, bas66, bas67, bas68, bas69, bas70, bas71, bas72, bas73, bas74, bas75, bas76, bas77, bas78, bas79, bas80, bas81, bas82, bas83, bas84, bas85, bas86, bas87, bas88, bas89, bas90, bas91, bas92, bas93, bas94, bas95, bas96, bas97, bas98, bas99, bas100, bas101, bas102, bas103, bas104, bas105, bas106, bas107, bas108, bas109, bas110, bas111, bas112, bas113, bas114, bas115, bas116, bas117, bas118, bas119, bas120, bas121, bas122, bas123, bas124, bas125, bas126, bas127, bas128, bas129, bas130, bas131, bas132, bas133, bas134, bas135, bas136, bas137, bas138, bas139, bas140, bas141, bas142, bas143, bas144, bas145, bas146, bas147, bas148, bas149, bas150, bas151, bas152, bas153, bas154, bas155, bas156, bas157, bas158, bas159, bas160, bas161, bas162, bas163, bas164, bas165, bas166, bas167, bas168, bas169, bas170, bas171, bas172, bas173, bas174, bas175, bas176, bas177, bas178, bas179, bas180, bas181, bas182, bas183, bas184, bas185, bas186, bas187, bas188, bas189, bas190, bas191, bas192, bas193, bas194, bas195, bas196, bas197, bas198, bas199, bas200, bas201, bas202, bas203, bas204, bas205, bas206, bas207, bas208, bas209, bas210, bas211, bas212, bas213, bas214, bas215, bas216, bas217, bas218, bas219, bas220, bas221, bas222, bas223, bas224, bas225, bas226, bas227, bas228, bas229, bas230, bas231, bas232, bas233, bas234, bas235, bas236, bas237, bas238, bas239, bas240, bas241, bas242, bas243, bas244, bas245, bas246, bas247, bas248, bas249, bas250, bas251, bas252, bas253, bas254, bas255, bas256, bas257, bas258, bas259, bas260, bas261, bas262, bas263, bas264, bas265, bas266, bas267, bas268, bas269, bas270, bas271, bas272, bas273, bas274, bas275, bas276, bas277, bas278, bas279, bas280, bas281, bas282, bas283, bas284, bas285, bas286, bas287, bas288, bas289, bas290)
             insert_record6("basics1", TextBox14.Text.Trim, bas291, bas292, bas293, bas294, bas295, bas296, bas297, bas298, bas299, bas300, bas301, bas302, bas303, bas304, bas305, bas306, bas307, bas308, bas309, bas310, bas311, bas312, bas313, bas314, bas315, bas316, bas317, bas318, bas319, bas320, bas321, bas322, bas323, bas324, bas325, bas326, bas327, bas328, bas329, bas330, bas331, bas332, bas333, bas334, bas335, bas336, bas337, bas338, bas339, bas340, bas341, bas342, bas343, bas344, bas345, bas346, bas347, bas348, bas349, bas350, bas351, bas352, bas353, bas354, bas355, bas356, bas357, bas358, bas359, bas360, bas361, bas362, bas363, bas364, bas365, bas366, bas367, bas368, bas369, bas370, bas371, bas372, bas373, bas374, bas375, bas376, bas377, bas378, bas379, bas380, bas381, bas382, bas383, bas384, bas385, bas386, bas387, bas388, bas389, bas390, bas391, bas392, bas393, bas394, bas395, bas396, bas397, bas398, bas399, bas400, bas401, bas402, bas403, bas404, bas405, bas406, bas407, bas408, bas409, bas410, bas411, bas412, bas413, bas414, bas415, bas416, bas417, bas418, bas419, bas420, bas421, bas422, bas423, bas424, bas425, bas426, bas427, bas428, bas429, bas430, bas431, bas432, bas433, bas434, bas435, bas436, bas437, bas438, bas439, bas440, bas441, bas442, bas443, bas444, bas445, bas446, bas447, bas448, bas449, bas450, bas451, bas452, bas453, bas454, bas455, bas456, bas457, bas458, bas459, bas460, bas461, bas462, bas463, bas464, bas465, bas466, bas467, bas468, bas469, bas470, bas471, bas472, bas473, bas474, bas475, bas476, bas477, bas478, bas479, bas480, bas481, bas482, bas483, bas484, bas485, bas486, bas487, bas488, bas489, bas490, bas491, bas492, bas493, bas494, bas495, bas496, bas497, bas498, bas499, bas500, bas501, bas502, bas503, bas504, bas505, bas506, bas507, bas508, bas509, bas510, bas511, bas512, bas513, bas514, bas515, bas516, bas517, bas518, bas519, bas520, bas521, bas522, bas523, bas524, bas525, bas526, bas527, bas528, bas529, bas530, bas531, bas532, bas533, bas534, bas535, bas536, bas537, bas538, bas539, bas540, bas541, bas542, bas543, bas544, bas545, bas546, bas547, bas548, bas549, bas550, bas551, bas552, bas553, bas554, bas555, bas556, bas557, bas558, bas559, bas560, bas561, bas562, bas563, bas564, bas565, bas566, bas567, bas568, bas569, bas570, bas571, bas572, bas573, bas574, bas575, bas576, bas577, bas578, bas579, bas580, bas581, bas582, bas583, bas584, bas585, bas586, bas587, bas588, bas589, bas590, bas591, bas592, bas593, bas594, bas595, bas596, bas597, bas598, bas599, bas600, bas601, bas602, bas603, bas604, bas605, bas606, bas607, bas608, bas609, bas610, bas611, bas612, bas613, bas614, bas615, bas616, bas617, bas618, bas619, bas620, bas621, bas622, bas623, bas624, bas625, bas626, bas627, bas628, bas629, bas630, bas631, bas632, bas633, bas634, bas635, bas636, bas637, bas638, bas639, bas640, bas641, bas642, bas643, bas644, bas645, bas646, bas647, bas648, bas649, bas650, bas651, bas652, bas653, bas654, bas655, bas656, bas657, bas658, bas659, bas660, bas661, bas662, bas663, bas664, bas665, bas666, bas667, bas668, bas669, bas670, bas671, bas672, bas673, bas674, bas675)
-            insert_record9("basics2", TextBox14.Text.Trim, bas676, bas677, bas678, bas679, bas680, bas681, bas682, bas683, bas684, bas685, bas686, bas687, bas688, bas689, bas690, bas691, bas692, bas693, bas694, bas695, bas696, bas697, bas698, bas699, bas700, bas701, bas702, bas703, bas704, bas705, bas706, bas707, bas708, bas709, bas710, bas711, bas712, bas713, bas714, bas715, bas716, bas717, bas718, bas719, bas720, bas721, bas722, bas723, bas724, bas725, bas726, bas727, bas728, bas729, bas730, bas731, bas732, bas733, bas734, bas735, bas736, bas737, bas738, bas739, bas740, bas741, bas742, bas743, bas744, bas745, bas746, bas747, bas748, bas749, bas750, bas751, bas752, bas753, bas754, bas755, bas756, bas757, bas758, bas759, bas760, bas761, bas762, bas763, bas764, bas765, bas766, bas767, bas768, bas769, bas770, bas771, bas772, bas773, bas774, bas775, bas776, bas777, bas778, bas779, bas780, bas781, bas782, bas783, bas784, bas785, bas786, bas787, bas788, bas789, bas790, bas791, bas792, bas793, bas794, bas795, bas796, bas797, bas798, bas799, bas800, bas801, bas802, bas803, bas804, bas805, bas806, bas807, bas808, bas809, bas810, bas811, bas812, bas813, bas814, bas815, bas816, bas817, bas818, bas819, bas820, bas821, bas822, bas823, bas824, bas825, bas826, bas827, bas828, bas829, bas830, bas831, bas832, bas833, bas834, bas835, bas836, bas837, bas838, bas839, bas840, bas841, bas842, bas843, bas844, bas845, bas846, bas847, bas848, bas849, bas850, bas851, bas852, bas853, bas854, bas855, bas856, bas857, bas858, bas859, bas860, bas861, bas862, bas863, bas864, bas865, bas866, bas867, bas868, bas869, bas870, bas871, bas872, bas873, bas874, bas875, bas876, bas877, bas878, bas879, bas880, bas881, bas882, bas883, bas884, bas885, bas886, bas887, bas888, bas889, bas890, bas891, bas892, bas893, bas894, bas895, bas896, bas897, bas898, bas899, bas900, bas901, bas902, bas903, bas904, bas905, bas906, bas907, bas908, bas909, bas910, bas911, bas912, bas913, bas914, bas915, bas916, bas917, bas918, bas919, bas920, bas921, bas922, bas923, bas924, bas925, bas926, bas927, bas928, bas929, bas930, bas931, bas932, bas933, bas934, bas935, bas936, bas937, bas938, bas939, bas940, bas941, bas942, bas943, bas944, bas945, bas946, bas947, bas948, bas949, bas950, bas951, bas952, bas953, bas954, bas955, bas956, bas957, bas958, bas959, bas960, bas961, bas962, bas963, bas964, bas965, bas966, bas967, bas968, bas969, bas970, bas971, bas972, bas973, bas974, bas975, bas976, bas977, bas978, bas979, bas980, bas981, bas982, bas983, bas984, bas985, bas986, bas987, bas988, bas989, bas990, bas991, bas992, bas993, bas994, bas995, bas996, bas997, bas998, bas999, bas1000, bas1001, bas1002, bas1003, bas1004, bas1005, bas1006, bas1007, bas1008, bas1009, bas1010, bas1011, bas1012, bas1013, bas1014, bas1015, bas1016, bas1017, bas1018, bas1019, bas1020, bas1021, bas1022, bas1023, bas1024, bas1025, bas1026, bas1027, bas1028, bas1029, bas1030, bas1031, bas1032, bas1033, bas1034, bas1035, bas1036, bas1037, bas1038, bas1039, bas1040, bas1041, bas1042, bas1043, bas1044, bas1045, bas1046, bas1047, bas1048, bas1049, bas1050, bas1051, bas1052, bas1053, bas1054, bas1055, bas1056, bas1057, bas1058, bas1059, bas1060, bas1061, bas1062, bas1063, bas1064, bas1065, bas1066, bas1067, bas1068, bas1069, bas1070, bas1071, bas1072, bas1073, bas1074, bas1075, bas1076, bas1077, bas1078, bas1079, bas1080, bas1081, bas1082, bas1083, bas1084, bas1085, bas1086, bas1087, bas1088, bas1089, bas1090, bas1091, bas1092, bas1093, bas1094, bas1095, bas1096, bas1097, bas1098, bas1099, bas1100)
+            ' The program's upgrade steps, in their numbered order, now that the tables and the first user's
+            ' rows exist: the columns, tables and settings defaults that a company gets from them.
+            tahdith_new = True
+            tahdith67() : tahdith68() : tahdith69() : tahdith70() : tahdith71() : tahdith72() : tahdith73() : tahdith74() : tahdith75() : tahdith76() : tahdith77() : tahdith78() : tahdith79() : tahdith80() : tahdith81() : tahdith82() : tahdith83() : tahdith84() : tahdith85() : tahdith86() : tahdith87() : tahdith88() : tahdith89() : tahdith90() : tahdith91() : tahdith92()
+            tahdith98()
+            apd_bc()
+            tahdith135() : tahdith136() : tahdith137() : tahdith138() : tahdith139() : tahdith140() : tahdith141() : tahdith142() : tahdith143() : tahdith144() : tahdith145() : tahdith146() : tahdith147() : tahdith148() : tahdith149() : tahdith150()
+            tahdith151() : tahdith152() : tahdith153() : tahdith154() : tahdith155() : tahdith156() : tahdith157() : tahdith158() : tahdith159() : tahdith160() : tahdith161() : tahdith162()
+            tahdith163() : tahdith164() : tahdith165() : tahdith166() : tahdith167() : tahdith168() : tahdith169() : tahdith170() : tahdith171() : tahdith172()
+            tahdith173() : tahdith174() : tahdith175() : tahdith176() : tahdith177() : tahdith178() : tahdith179() : tahdith180() : tahdith181()
+            tahdith182() : tahdith183() : tahdith184() : tahdith185() : tahdith186() : tahdith187() : tahdith188() : tahdith189() : tahdith190() : tahdith191() : tahdith192() : tahdith193() : tahdith194() : tahdith195() : tahdith196() : tahdith197() : tahdith198()
+            tahdith199() : tahdith200() : tahdith201() : tahdith202() : tahdith203() : tahdith204() : tahdith205() : tahdith206()
+            tahdith_new = False
 
             Dim acc_new As String = TextBox20.Text.Trim.Split("@"c)(0)
             If acc_new = "" Then acc_new = acc_code
@@ -955,6 +947,7 @@ Partial Public Class Form1
             ButtonItem0101_Click(sender, e)
             MsgBox("تم انشاء الملف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
+            tahdith_new = False
             Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1963")
         End Try
@@ -964,7 +957,7 @@ Partial Public Class Form1
     ''' Creates table_name in the taa layout for the tables that the code fills by position and that no
     ''' creating routine of that width makes: serial, taa01 int and taa02 to the last of count columns
     ''' varchar(size). drarador014 takes the 800 values of insert_record800 (taa01 int and the rest
-    ''' varchar(200), as tahdith77 and tahdith98 leave them); libraa12 the 4 of Form179's insert_record001.
+    ''' varchar(200), as tahdith77 and tahdith98 leave them); libraa12 the 10 of Form179's insert_record001.
     ''' </summary>
     Sub insert_table_taa(ByVal table_name As String, ByVal count As Integer, ByVal size As Integer)
         oCmd = New SqlCommand

@@ -303,7 +303,7 @@ Module Module3
             com.CommandText = sqll
             com.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3029")
+            If Not tahdith_new Then MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3029")
 
         Finally
             oCmd.Connection.Close()
@@ -325,7 +325,7 @@ Module Module3
             com.CommandText = sqll
             com.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3030")
+            If Not tahdith_new Then MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3030")
 
         Finally
             oCmd.Connection.Close()
@@ -346,7 +346,7 @@ Module Module3
             com.CommandText = sqll
             com.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3042")
+            If Not tahdith_new Then MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3042")
 
         Finally
             oCmd.Connection.Close()

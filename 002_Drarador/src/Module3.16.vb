@@ -10,7 +10,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A3050")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A3050")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -25,7 +25,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A3073")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A3073")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -40,7 +40,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A4307")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A4307")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -55,7 +55,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A4105")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A4105")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -70,7 +70,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A5369")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A5369")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -85,7 +85,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A5370")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A5370")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -115,7 +115,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A5179")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A5179")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -202,7 +202,7 @@ Partial Module Module3
             oTrans.CommandText = STRING_COMMAND
             oTrans.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A4618")
+            If Not tahdith_new Then MsgBox(ex.Message, vbExclamation, "DorroRio - A4618")
         Finally
             oCmd.Connection.Close()
         End Try

@@ -95,7 +95,7 @@ Partial Module Module3
             oCmd2.CommandText = sSql
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2949")
+            If Not tahdith_new Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2949")
         Finally
             oCmd.Connection.Close()
         End Try
@@ -118,7 +118,7 @@ Partial Module Module3
             oCmd2.CommandText = sSql
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2949")
+            If Not tahdith_new Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2949")
         Finally
             oCmd.Connection.Close()
         End Try

@@ -13,6 +13,12 @@ Imports System.Management.Instrumentation
 Partial Module Module3
 
     ''' <summary>
+    ''' True while Process4 (File > New database) runs these steps on a company whose tables were just
+    ''' made at their present widths: a column a step adds that is already there, or drops that is
+    ''' already gone, is then not reported by the column helpers.
+    ''' </summary>
+    Public tahdith_new As Boolean
+    ''' <summary>
     ''' Step 67. drarador007 to drarador010 are built here before the ra_table calls below name
     ''' them, so these four calls must stay ahead of the column changes on those tables.
     ''' </summary>
