@@ -244,7 +244,7 @@ tyu:
                     pp = System.Reflection.Assembly.GetExecutingAssembly.Location
                     path_drarador = pp
 
-                    pp1 = pp.Substring(0, pp.Length - 14)
+                    pp1 = System.IO.Path.GetDirectoryName(pp) & System.IO.Path.DirectorySeparatorChar
                     SaveSetting("Drarador Soft", "path_Folder", "path", pp1)
 
                     SaveSetting("Drarador Soft", "Birth", "yy", "2024")

@@ -105,10 +105,8 @@ Partial Public Class Form132
             ' Keeps the last eight characters of the menu item's text.
             ver_pp = Microsoft.VisualBasic.Right(ver_pp, 8)
             pp = System.Reflection.Assembly.GetExecutingAssembly.Location
-            ' Drops the last nine characters of the executable's path, so for "C:\App\Form1.exe"
-            ' pp1 is "C:\App\". "My Data" is appended with no separator, so the result ends at the
-            ' folder only when the file name is nine characters long.
-            pp1 = pp.Substring(0, pp.Length - 9)
+            ' The executable's folder with its separator, so for "C:\App\Drarador.exe" pp1 is "C:\App\".
+            pp1 = System.IO.Path.GetDirectoryName(pp) & System.IO.Path.DirectorySeparatorChar
             Try
                 file_loc = GetSetting("Drarador2004", "Karim_Nader", "location", "")
                 server_name = GetSetting("Drarador2004", "Karim_Nader", "Server", "")
