@@ -50,7 +50,7 @@ Partial Class Form43
         Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Column53 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column53 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
@@ -189,7 +189,7 @@ Partial Class Form43
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column54, Me.Column30, Me.Column1, Me.Column2, Me.Column9, Me.Column8, Me.Column7, Me.Column6, Me.Column5, Me.Column4, Me.Column53})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column53, Me.Column54, Me.Column30, Me.Column1, Me.Column2, Me.Column9, Me.Column8, Me.Column7, Me.Column6, Me.Column5, Me.Column4})
         Me.DataGridView1.Location = New System.Drawing.Point(8, 161)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
@@ -361,6 +361,6 @@ Partial Class Form43
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents Column53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column53 As System.Windows.Forms.DataGridViewCheckBoxColumn
 
 End Class
