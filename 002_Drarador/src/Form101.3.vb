@@ -470,7 +470,7 @@ Partial Public Class Form101
 
     End Sub
 #End Region
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         Label7.Text = DateTimePicker1.Value
     End Sub
 

@@ -32,7 +32,7 @@ Partial Public Class Form103
         TextBox22.Text = xx
     End Sub
 
-    Private Sub ButtonX1_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
         ' The button stays disabled while the whole batch runs, so a second click cannot start
         ' another pass.
         ButtonX1.Enabled = False

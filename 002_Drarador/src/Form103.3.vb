@@ -10,7 +10,7 @@ Partial Public Class Form103
 
     Friend WithEvents ListView7 As System.Windows.Forms.ListView
 
-    Private Sub ListView7_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListView7_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView7.DoubleClick
 
         ' TIDAK DIPAKAI LAGI
         Try
@@ -70,7 +70,7 @@ Partial Public Class Form103
 
     End Sub
 
-    Private Sub ListView7_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListView7_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView7.Enter
 
         ' Preselecting the first row lets Enter pick a row right after the list gets focus.
         If ListView7.Items.Count >= 1 Then
@@ -79,7 +79,7 @@ Partial Public Class Form103
 
     End Sub
 
-    Private Sub ListView7_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ListView7_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ListView7.KeyPress
 
         If e.KeyChar = Chr(13) Then
             ListView7_DoubleClick(sender, e)

@@ -105,7 +105,7 @@ Partial Public Class Form103
         End Try
     End Sub
 
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
         Call JbsaPrintDataGridView.PrintJbsaDataGridView.Print_Grid(DataGridView1)
     End Sub
 

@@ -15,7 +15,7 @@ Partial Public Class Form103
     Dim txt_62 As String
     Dim Form_Load103 As Integer
 
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
         ' While Form_Load103 is 1, changing the radios neither saves the mode nor reruns the
         ' search.
         If Form_Load103 = 1 Then Exit Sub
@@ -36,7 +36,7 @@ Partial Public Class Form103
         Process4_Exited(sender, e)
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         If Form_Load103 = 1 Then Exit Sub
         ' All three handlers read every radio, so the result does not depend on which button
         ' raised the event.
@@ -55,7 +55,7 @@ Partial Public Class Form103
         Process4_Exited(sender, e)
     End Sub
 
-    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton8.CheckedChanged
         If Form_Load103 = 1 Then Exit Sub
         If RadioButton6.Checked Then
             SaveSetting("Drarador", "ranom", "flat55", "1")
@@ -166,11 +166,11 @@ Partial Public Class Form103
         End Try
     End Sub
 
-    Private Sub Label67_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label67_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label67.Click
         TextBox13.Text = TextBox19.Text
     End Sub
 
-    Private Sub Label67_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label67_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label67.DoubleClick
         TextBox13.Text = TextBox19.Text
     End Sub
 

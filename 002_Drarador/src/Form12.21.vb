@@ -492,7 +492,7 @@ Partial Public Class Form12
     ''' each number with the last one loaded (n23) then opens every bill exactly once, however many
     ''' rows it has in bill4.
     ''' </summary>
-    Private Sub MenuItem37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem37.Click
         Try
             query35 = "select * from bill4 order by bnumber"
             data_adapter35 = New SqlDataAdapter(query35, CSUD)

@@ -13,7 +13,7 @@ Partial Public Class Form120
 
     Dim bon_2 As Integer 'تأكيد رقم سند الايجار العقاري
 
-    Private Sub ToolStripButton11_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripButton11_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton11.Click
         Try
             save_b = 1
 

@@ -108,7 +108,7 @@ Partial Public Class Form120
         End Try
     End Sub
 
-    Private Sub TextBox8_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox8_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox8.KeyPress
         Try
             ' Acts only on Enter. The typed text is matched against the bon20 reference field.
             If e.KeyChar = Chr(13) Then

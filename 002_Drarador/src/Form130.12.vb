@@ -480,7 +480,7 @@ Partial Public Class Form130
 
         coloring_rows_DataGridView(DataGridView1)
     End Sub
-    Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
         TextBox10_TextChanged(sender, e)
     End Sub
     Private Sub get_number(ByVal table_name As String)

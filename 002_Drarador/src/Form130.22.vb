@@ -222,7 +222,7 @@ Partial Public Class Form130
         End If
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         If sbar = 1 Then
             Call lap_datagridveiw1()
             DataGridView1.Select()
@@ -310,7 +310,7 @@ Partial Public Class Form130
         End If
     End Sub
 
-    Private Sub ComboBox12_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox12_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox12.SelectedIndexChanged
         strSQL2 = "select * from drarador021 where taa03 = @card " & "or taa04 = @card "
         data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
         data_adapter2.SelectCommand.Parameters.AddWithValue("@card", ComboBox12.Text)

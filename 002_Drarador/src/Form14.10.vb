@@ -274,7 +274,7 @@ Partial Public Class Form14
     ''' Each flag that is 1 is reset to 0 before its handler is called, so that handler sees it
     ''' cleared. The flags are tested in this fixed order, and every flag still set runs.
     ''' </summary>
-    Private Sub Label58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label58.Click
         Label57_MouseMove(sender, Nothing)
         GroupBox7.Visible = False : updat = 0
         If bond = 1 Then bond = 0 : TextBox1_Enter(sender, e)
@@ -412,7 +412,7 @@ Partial Public Class Form14
         Label54.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
         Label58.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
     End Sub
-    Private Sub Label59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label59.Click
         Label62_MouseMove(sender, Nothing)
         GroupBox8.Visible = False
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class Form14
     ''' entry's records and rewrites them under old_number. Any other kin writes nothing and only
     ''' closes the panel.
     ''' </summary>
-    Private Sub Label63_Click(sender As Object, e As EventArgs)
+    Private Sub Label63_Click(sender As Object, e As EventArgs) Handles Label63.Click
         Label74_MouseMove(sender, Nothing)
         ' The year-first, zero-padded format makes these strings sort in date order.
         date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
@@ -100,7 +100,7 @@ Partial Public Class Form14
     ''' <summary>
     ''' Closes the entry panel without saving.
     ''' </summary>
-    Private Sub Label72_Click(sender As Object, e As EventArgs)
+    Private Sub Label72_Click(sender As Object, e As EventArgs) Handles Label72.Click
         Label74_MouseMove(sender, Nothing)
         GroupBox10.Visible = False
     End Sub
@@ -127,32 +127,32 @@ Partial Public Class Form14
     ''' <summary>
     ''' Buttons 1 and 2 give the keyboard the same actions as the two panel labels.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Label63_Click(sender, e)
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Label72_Click(sender, e)
     End Sub
 
     ''' <summary>
     ''' On focus, clear the pair and then highlight this button's label; on leaving, just clear.
     ''' </summary>
-    Private Sub Button1_Enter(sender As Object, e As EventArgs)
+    Private Sub Button1_Enter(sender As Object, e As EventArgs) Handles Button1.Enter
         Label74_MouseMove(sender, Nothing)
         Label63_MouseMove(sender, Nothing)
     End Sub
 
-    Private Sub Button1_Leave(sender As Object, e As EventArgs)
+    Private Sub Button1_Leave(sender As Object, e As EventArgs) Handles Button1.Leave
         Label74_MouseMove(sender, Nothing)
     End Sub
 
-    Private Sub Button2_Enter(sender As Object, e As EventArgs)
+    Private Sub Button2_Enter(sender As Object, e As EventArgs) Handles Button2.Enter
         Label74_MouseMove(sender, Nothing)
         Label72_MouseMove(sender, Nothing)
     End Sub
 
-    Private Sub Button2_Leave(sender As Object, e As EventArgs)
+    Private Sub Button2_Leave(sender As Object, e As EventArgs) Handles Button2.Leave
         Label74_MouseMove(sender, Nothing)
 
     End Sub
@@ -161,119 +161,119 @@ Partial Public Class Form14
     ''' Buttons 3 to 18 follow the same pattern for the other menu groups. Each Enter clears its
     ''' group with one shared MouseMove handler, then highlights its own label.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Label60_Click(sender, e)
 
     End Sub
 
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Label59_Click(sender, e)
     End Sub
 
-    Private Sub Button3_Enter(sender As Object, e As EventArgs)
+    Private Sub Button3_Enter(sender As Object, e As EventArgs) Handles Button3.Enter
         Label62_MouseMove(sender, Nothing)
         Label60_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button3_Leave(sender As Object, e As EventArgs)
+    Private Sub Button3_Leave(sender As Object, e As EventArgs) Handles Button3.Leave
         Label62_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button4_Enter(sender As Object, e As EventArgs)
+    Private Sub Button4_Enter(sender As Object, e As EventArgs) Handles Button4.Enter
         Label62_MouseMove(sender, Nothing)
         Label59_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button4_Leave(sender As Object, e As EventArgs)
+    Private Sub Button4_Leave(sender As Object, e As EventArgs) Handles Button4.Leave
         Label62_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Label55_Click(sender, e)
 
     End Sub
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Label54_Click(sender, e)
 
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs)
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         Label58_Click(sender, e)
 
     End Sub
 
-    Private Sub Button5_Enter(sender As Object, e As EventArgs)
+    Private Sub Button5_Enter(sender As Object, e As EventArgs) Handles Button5.Enter
         Label57_MouseMove(sender, Nothing)
         Label55_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button5_Leave(sender As Object, e As EventArgs)
+    Private Sub Button5_Leave(sender As Object, e As EventArgs) Handles Button5.Leave
         Label57_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button6_Enter(sender As Object, e As EventArgs)
+    Private Sub Button6_Enter(sender As Object, e As EventArgs) Handles Button6.Enter
         Label57_MouseMove(sender, Nothing)
         Label54_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button6_Leave(sender As Object, e As EventArgs)
+    Private Sub Button6_Leave(sender As Object, e As EventArgs) Handles Button6.Leave
         Label57_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button7_Enter(sender As Object, e As EventArgs)
+    Private Sub Button7_Enter(sender As Object, e As EventArgs) Handles Button7.Enter
         Label57_MouseMove(sender, Nothing)
         Label58_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button7_Leave(sender As Object, e As EventArgs)
+    Private Sub Button7_Leave(sender As Object, e As EventArgs) Handles Button7.Leave
         Label57_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Label51_Click(sender, e)
 
     End Sub
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         Label39_Click(sender, e)
 
     End Sub
 
-    Private Sub Button8_Enter(sender As Object, e As EventArgs)
+    Private Sub Button8_Enter(sender As Object, e As EventArgs) Handles Button8.Enter
         Label53_MouseMove(sender, Nothing)
         Label51_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button8_Leave(sender As Object, e As EventArgs)
+    Private Sub Button8_Leave(sender As Object, e As EventArgs) Handles Button8.Leave
         Label53_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button9_Enter(sender As Object, e As EventArgs)
+    Private Sub Button9_Enter(sender As Object, e As EventArgs) Handles Button9.Enter
         Label53_MouseMove(sender, Nothing)
         Label39_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button9_Leave(sender As Object, e As EventArgs)
+    Private Sub Button9_Leave(sender As Object, e As EventArgs) Handles Button9.Leave
         Label53_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Label48_Click(sender, e)
 
     End Sub
@@ -282,17 +282,17 @@ Partial Public Class Form14
     ''' <summary>
     ''' Only highlights on Enter; Leave clears through Label50's handler.
     ''' </summary>
-    Private Sub Button10_Enter(sender As Object, e As EventArgs)
+    Private Sub Button10_Enter(sender As Object, e As EventArgs) Handles Button10.Enter
         Label48_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button10_Leave(sender As Object, e As EventArgs)
+    Private Sub Button10_Leave(sender As Object, e As EventArgs) Handles Button10.Leave
         Label50_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs)
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         Label45_Click(sender, e)
 
     End Sub
@@ -300,124 +300,124 @@ Partial Public Class Form14
     ''' <summary>
     ''' Only highlights on Enter; Leave clears through Label47's handler.
     ''' </summary>
-    Private Sub Button11_Enter(sender As Object, e As EventArgs)
+    Private Sub Button11_Enter(sender As Object, e As EventArgs) Handles Button11.Enter
         Label45_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button11_Leave(sender As Object, e As EventArgs)
+    Private Sub Button11_Leave(sender As Object, e As EventArgs) Handles Button11.Leave
         Label47_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         Label42_Click(sender, e)
 
     End Sub
 
-    Private Sub Button13_Click(sender As Object, e As EventArgs)
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         Label43_Click(sender, e)
 
     End Sub
 
-    Private Sub Button14_Click(sender As Object, e As EventArgs)
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
         Label41_Click(sender, e)
 
     End Sub
 
-    Private Sub Button12_Enter(sender As Object, e As EventArgs)
+    Private Sub Button12_Enter(sender As Object, e As EventArgs) Handles Button12.Enter
         Label34_MouseMove(sender, Nothing)
         Label42_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button12_Leave(sender As Object, e As EventArgs)
+    Private Sub Button12_Leave(sender As Object, e As EventArgs) Handles Button12.Leave
         Label34_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button13_Enter(sender As Object, e As EventArgs)
+    Private Sub Button13_Enter(sender As Object, e As EventArgs) Handles Button13.Enter
         Label34_MouseMove(sender, Nothing)
         Label43_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button13_Leave(sender As Object, e As EventArgs)
+    Private Sub Button13_Leave(sender As Object, e As EventArgs) Handles Button13.Leave
         Label34_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button14_Enter(sender As Object, e As EventArgs)
+    Private Sub Button14_Enter(sender As Object, e As EventArgs) Handles Button14.Enter
         Label34_MouseMove(sender, Nothing)
         Label41_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button14_Leave(sender As Object, e As EventArgs)
+    Private Sub Button14_Leave(sender As Object, e As EventArgs) Handles Button14.Leave
         Label34_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs)
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         Label35_Click(sender, e)
 
     End Sub
 
-    Private Sub Button16_Click(sender As Object, e As EventArgs)
+    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
         Label36_Click(sender, e)
 
     End Sub
 
-    Private Sub Button15_Enter(sender As Object, e As EventArgs)
+    Private Sub Button15_Enter(sender As Object, e As EventArgs) Handles Button15.Enter
         Label33_MouseMove(sender, Nothing)
         Label35_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button15_Leave(sender As Object, e As EventArgs)
+    Private Sub Button15_Leave(sender As Object, e As EventArgs) Handles Button15.Leave
         Label33_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button16_Enter(sender As Object, e As EventArgs)
+    Private Sub Button16_Enter(sender As Object, e As EventArgs) Handles Button16.Enter
         Label33_MouseMove(sender, Nothing)
         Label36_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button16_Leave(sender As Object, e As EventArgs)
+    Private Sub Button16_Leave(sender As Object, e As EventArgs) Handles Button16.Leave
         Label33_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button17_Click(sender As Object, e As EventArgs)
+    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
         Label30_Click(sender, e)
 
     End Sub
 
-    Private Sub Button18_Click(sender As Object, e As EventArgs)
+    Private Sub Button18_Click(sender As Object, e As EventArgs) Handles Button18.Click
         Label29_Click(sender, e)
 
     End Sub
 
-    Private Sub Button17_Enter(sender As Object, e As EventArgs)
+    Private Sub Button17_Enter(sender As Object, e As EventArgs) Handles Button17.Enter
         Label1_MouseMove(sender, Nothing)
         Label30_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button17_Leave(sender As Object, e As EventArgs)
+    Private Sub Button17_Leave(sender As Object, e As EventArgs) Handles Button17.Leave
         Label1_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button18_Enter(sender As Object, e As EventArgs)
+    Private Sub Button18_Enter(sender As Object, e As EventArgs) Handles Button18.Enter
         Label1_MouseMove(sender, Nothing)
         Label29_MouseMove(sender, Nothing)
 
     End Sub
 
-    Private Sub Button18_Leave(sender As Object, e As EventArgs)
+    Private Sub Button18_Leave(sender As Object, e As EventArgs) Handles Button18.Leave
         Label1_MouseMove(sender, Nothing)
 
     End Sub

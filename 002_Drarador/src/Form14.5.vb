@@ -4,7 +4,7 @@ Imports System.Math
 Partial Public Class Form14
     Inherits System.Windows.Forms.Form
 
-    Private Sub Label55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label55.Click
         Dim em As System.Windows.Forms.MouseEventArgs
         Dim b, k As Decimal
         Label57_MouseMove(sender, em)

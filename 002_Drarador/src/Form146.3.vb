@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class Form146
     Inherits System.Windows.Forms.Form
 
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -156,7 +156,7 @@ Partial Public Class Form146
         End Try
     End Sub
 
-    Private Sub TextBox2_Leave(sender As Object, e As EventArgs)
+    Private Sub TextBox2_Leave(sender As Object, e As EventArgs) Handles TextBox2.Leave
         Try
             TextBox2_KeyPress(sender, e)
         Catch ex As Exception

@@ -166,7 +166,7 @@ Partial Public Class Form167
         End Try
 
     End Sub
-    Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton9.CheckedChanged
 
 
         ' While Form_Load167 is 1, the initial radio states are not saved back to the setting.
@@ -194,7 +194,7 @@ kh1:
 
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton7_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.CheckedChanged
 
 
         If Form_Load167 = 1 Then
@@ -217,7 +217,7 @@ kh1:
 kh1:
     End Sub
 
-    Private Sub RadioButton8_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton8.CheckedChanged
 
 
         If Form_Load167 = 1 Then

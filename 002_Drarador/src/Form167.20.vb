@@ -493,7 +493,7 @@ Partial Public Class Form167
 
     End Sub
 
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
 
         ' Prints the grid as it currently appears.
         PrintJbsaDataGridView.Print_Grid(DataGridView1)

@@ -389,13 +389,13 @@ Partial Public Class Form176
 
     End Sub
 
-    Private Sub ToolStripMenuItem21_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem21_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem21.Click
 
         Call ToolStripButton1_Click(sender, e)
 
     End Sub
 
-    Private Sub ToolStripMenuItem24_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem24_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem24.Click
 
         Call ToolStripButton12_Click(sender, e)
 
@@ -515,7 +515,7 @@ Partial Public Class Form176
 
     End Sub
 
-    Private Sub ToolStripMenuItem23_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem23_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem23.Click
         Dim fullpath As String
         Dim conn4 As String
         Dim myData As New DataSet
@@ -577,17 +577,17 @@ Partial Public Class Form176
 
     End Sub
 
-    Private Sub ToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem14.Click
         Call ToolStripButton3_Click(sender, e)
 
     End Sub
 
-    Private Sub ToolStripMenuItem22_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem22_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem22.Click
         Call ToolStripButton2_Click(sender, e)
 
     End Sub
 
-    Private Sub ToolStripMenuItem26_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem26_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem26.Click
 
 
         Call ToolStripButton10_Click(sender, e)

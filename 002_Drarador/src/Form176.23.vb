@@ -231,7 +231,7 @@ Partial Public Class Form176
             End If
         End If
     End Sub
-    Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem27.Click
         TextBox17.Select()
         TextBox17.Focus()
     End Sub
@@ -347,7 +347,7 @@ Partial Public Class Form176
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Nimbus Apps - A2620")
         End Try
     End Sub
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
         PrintJbsaDataGridView.Print_Grid(DataGridView1)
     End Sub
 End Class

@@ -329,7 +329,7 @@ Partial Public Class Form251
         End Try
     End Sub
 
-    Private Sub ListView7_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub ListView7_DoubleClick(sender As Object, e As EventArgs) Handles ListView7.DoubleClick
         Try
             Dim t0, t1, t2, t3, t4, t5, t6 As String
             Dim i As ListViewItem
@@ -355,14 +355,14 @@ Partial Public Class Form251
         End Try
     End Sub
 
-    Private Sub ListView7_Enter(sender As Object, e As EventArgs)
+    Private Sub ListView7_Enter(sender As Object, e As EventArgs) Handles ListView7.Enter
         If ListView7.Items.Count >= 1 Then
             ' Preselects the first row so Enter picks it without extra navigation.
             ListView7.Items.Item(0).Selected = True
         End If
     End Sub
 
-    Private Sub ListView7_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ListView7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ListView7.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             ListView7_DoubleClick(sender, e)
         End If

@@ -35,7 +35,7 @@ Partial Public Class Form251
     ''' decides the mode: 6 gives 1, 7 gives 2, 8 gives 3. If none is checked, nothing is saved but
     ''' the search still re-runs.
     ''' </summary>
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
         ' While Form_Load103 is 1, changing the option neither saves the mode nor re-runs the
         ' search.
         If Form_Load103 = 1 Then Return
@@ -55,7 +55,7 @@ Partial Public Class Form251
         Process4_Exited(sender, e)
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         If Form_Load103 = 1 Then Return
         If RadioButton6.Checked = True Then
             SaveSetting("Drarador", "ranom", "flat55", 1)
@@ -72,7 +72,7 @@ Partial Public Class Form251
         Process4_Exited(sender, e)
     End Sub
 
-    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton8.CheckedChanged
         If Form_Load103 = 1 Then Return
         If RadioButton6.Checked = True Then
             SaveSetting("Drarador", "ranom", "flat55", 1)
@@ -194,11 +194,11 @@ Partial Public Class Form251
             Exit Sub
         End Try
     End Sub
-    Private Sub Label67_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label67_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label67.Click
         TextBox13.Text = TextBox19.Text
     End Sub
 
-    Private Sub Label67_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label67_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label67.DoubleClick
         TextBox13.Text = TextBox19.Text
     End Sub
 

@@ -107,7 +107,7 @@ Partial Public Class Form263
         End Try
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         PrintJbsaDataGridView.Print_Grid(DataGridView1)
     End Sub
 

@@ -179,10 +179,10 @@ Partial Public Class Form263
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4157")
         End Try
     End Sub
-    Private Sub Label67_Click(sender As Object, e As EventArgs)
+    Private Sub Label67_Click(sender As Object, e As EventArgs) Handles Label67.Click
         TextBox13.Text = TextBox19.Text
     End Sub
-    Private Sub Label67_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Label67_DoubleClick(sender As Object, e As EventArgs) Handles Label67.DoubleClick
         TextBox13.Text = TextBox19.Text
 
     End Sub

@@ -368,7 +368,7 @@ goto3:
 
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         ' The date is kept as text with a four-digit year and two-digit month and day, separated
         ' by slashes.
         date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")

@@ -584,7 +584,7 @@ Partial Public Class Form39
     ''' store filter. All steps share one Try, so a failure in any step skips every step after it,
     ''' including lode_comp. One such failure is a date outside a picker's MinDate to MaxDate range.
     ''' </summary>
-    Private Sub Form39_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form39_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Dim Form1 As New Form1
             Dim f3 As New Form1

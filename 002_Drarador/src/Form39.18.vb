@@ -189,7 +189,7 @@ Partial Public Class Form39
 
         End Try
     End Sub
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Enter runs Label3_Click. Escape closes whichever pick list is open, ListBox9 before
         ' ListBox11, and falls through to Label4_Click only when neither is visible.
         If e.KeyChar = ChrW(13) Then
@@ -239,7 +239,7 @@ Partial Public Class Form39
             End If
         End If
     End Sub
-    Private Sub TextBox1_Leave(sender As Object, e As EventArgs)
+    Private Sub TextBox1_Leave(sender As Object, e As EventArgs) Handles TextBox1.Leave
         Try
             If TextBox1.Text.Trim = "" Then
                 Exit Sub

@@ -42,7 +42,7 @@ Partial Public Class Form39
     ''' filters, run one gp routine, load the warehouse list, read inven back, then pick a display
     ''' routine from the view, warehouse count and price level.
     ''' </summary>
-    Private Sub Label3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.Click
         Try
             rsh = 0
             Label3.Select()

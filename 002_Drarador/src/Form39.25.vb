@@ -132,7 +132,7 @@ Partial Public Class Form39
 
 
 
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
         ' Clears the highlight before the form closes.
         Label5_MouseMove(sender, Nothing)
         Me.Close()

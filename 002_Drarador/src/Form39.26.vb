@@ -105,7 +105,7 @@ Partial Public Class Form39
         Label19.Font = New System.Drawing.Font("Arial", 14, System.Drawing.FontStyle.Bold)
     End Sub
 
-    Private Sub Form39_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Form39_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' On closing, the temporary inven, tdebt, sthade and tbalance data is cleared.
         delet_record("inven")
         delet_record1("inven")

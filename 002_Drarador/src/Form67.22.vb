@@ -351,7 +351,7 @@ Partial Public Class Form67
         TextBox1.Text = ""
     End Sub
 
-    Private Sub TabItem1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub TabItem1_Click(sender As System.Object, e As System.EventArgs) Handles TabItem1.Click
         ' This handler has no Handles clause, so it runs only when called or attached elsewhere.
         PanelEx2.Size = New Size(535, 145)
     End Sub

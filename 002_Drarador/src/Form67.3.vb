@@ -203,7 +203,7 @@ Partial Public Class Form67
     ''' This searches the text of TextBox8 and fills ListView1. Any non-empty text searches, with no
     ''' five-character minimum.
     ''' </summary>
-    Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs) Handles TextBox14.TextChanged
         Try
             Dim bty_line As Integer = 1
             Dim noob As String
@@ -254,7 +254,7 @@ Partial Public Class Form67
         End Try
     End Sub
 
-    Private Sub TextBox14_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox14_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox14.KeyPress
         If e.KeyChar = Chr(27) Then
             ListView2.Visible = False
             TextBox14.Text = ""

@@ -4,7 +4,7 @@ Imports JbsaPrintDataGridView
 Partial Public Class Form79
     Inherits System.Windows.Forms.Form
 
-    Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox6.SelectedIndexChanged
         Try
             ' dgv_r_79 is treated as the last row index, inclusive. Text matching no level leaves
             ' Column13 as it was.

@@ -479,7 +479,7 @@ Partial Public Class Form9
 
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         ' ------------------------[ DateTimePicker1.ValueChanged ]---------------------
         Label7.Text = DateTimePicker1.Value
     End Sub

@@ -343,7 +343,7 @@ Partial Public Class form253
     End Sub
 
 
-    Private Sub ListView7_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub ListView7_DoubleClick(sender As Object, e As EventArgs) Handles ListView7.DoubleClick
         Try
             Dim ba7 As String
             Dim ca7 As String
@@ -378,14 +378,14 @@ Partial Public Class form253
         End Try
     End Sub
 
-    Private Sub ListView7_Enter(sender As Object, e As EventArgs)
+    Private Sub ListView7_Enter(sender As Object, e As EventArgs) Handles ListView7.Enter
         If ListView7.Items.Count >= 1 Then
             ' The first row is preselected, so Enter picks it right away.
             ListView7.Items(0).Selected = True
         End If
     End Sub
 
-    Private Sub ListView7_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ListView7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ListView7.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             ListView7_DoubleClick(sender, e)
         End If

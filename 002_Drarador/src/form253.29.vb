@@ -105,7 +105,7 @@ Partial Public Class form253
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2620")
         End Try
     End Sub
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
         PrintJbsaDataGridView.Print_Grid(DataGridView1)
     End Sub
 End Class

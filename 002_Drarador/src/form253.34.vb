@@ -13,7 +13,7 @@ Partial Public Class form253
     Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
 
-    Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged
         ' While Form_Load103 is 1 nothing is saved or re-run, so setting the buttons during
         ' start-up cannot overwrite the remembered mode.
         If Form_Load103 = 1 Then Exit Sub
@@ -36,7 +36,7 @@ Partial Public Class form253
         Process4_Exited(sender, e)
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton7_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.CheckedChanged
         If Form_Load103 = 1 Then Exit Sub
         If RadioButton6.Checked = True Then
             SaveSetting("Drarador", "ranom", "flat55", 1)
@@ -52,7 +52,7 @@ Partial Public Class form253
         Process4_Exited(sender, e)
     End Sub
 
-    Private Sub RadioButton8_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton8.CheckedChanged
         If Form_Load103 = 1 Then Exit Sub
         If RadioButton6.Checked = True Then
             SaveSetting("Drarador", "ranom", "flat55", 1)
@@ -167,11 +167,11 @@ Partial Public Class form253
 
     End Sub
 
-    Private Sub Label67_Click(sender As Object, e As EventArgs)
+    Private Sub Label67_Click(sender As Object, e As EventArgs) Handles Label67.Click
         TextBox13.Text = TextBox19.Text
     End Sub
 
-    Private Sub Label67_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Label67_DoubleClick(sender As Object, e As EventArgs) Handles Label67.DoubleClick
         TextBox13.Text = TextBox19.Text
     End Sub
 
