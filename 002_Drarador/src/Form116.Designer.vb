@@ -647,6 +647,7 @@ Partial Class Form116
         '
         'RadioButton3
         '
+        Me.RadioButton3.Checked = True
         Me.RadioButton3.Location = New System.Drawing.Point(8, 417)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)

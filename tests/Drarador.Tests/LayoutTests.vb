@@ -1,0 +1,252 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+' Issue 22: screens whose layout was written since. Their designers now call InitializeComponent (Form57, Form168),
+' put the grid columns where the code reads them (Form120, Form103, Form251, Form115), join the handlers to their
+' controls (Form39) and check the day book's start option (Form116). Each job is driven from Form1's menus.
+<Collection("program")>
+Public Class LayoutTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' File > Open database file (Form57) lists the company files, and a file picked shows its name and company.
+    <Fact>
+    Public Sub TheImportScreenListsTheCompanyFiles()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim import = CType(Opened("Form57", Sub() ProgramFixture.ClickMenu(f, "ButtonItem125")), Form57)
+                        Dim row = import.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = ProgramFixture.Company)
+                        row.Selected = True
+                        Application.DoEvents()
+                        Assert.Equal(ProgramFixture.Company, import.Label8.Text)
+                        Assert.Equal("Test Company", import.Label9.Text)
+                    End Sub)
+    End Sub
+
+    ' Help > support (Form152) > support report (Form168): a new report with a technician (an employee of the service
+    ' technician kind) is saved to drarador34.
+    <Fact>
+    Public Sub ASupportReportIsSaved()
+        Dim f = program.MainForm()
+        Const tech = "B22 فني الدعم"
+        WithScreens(Sub(boxes)
+                        If Rows("select * from employee where nan = N'" & tech & "'").Count = 0 Then AddTechnician(tech)
+                        Dim before = Rows("select * from drarador34").Count
+                        Dim board = CType(Opened("Form152", Sub() ProgramFixture.ClickMenu(f, "ButtonItem117")), Form152)
+                        Dim report = CType(Opened("Form168", Sub() board.BubbleButton4.PerformClick()), Form168)
+                        report.ToolStripButton1.PerformClick()
+                        report.ComboBox3.SelectedItem = tech
+                        report.TextBox1.Text = "B22 caller"
+                        boxes.Texts.Clear()
+                        report.ToolStripButton2.PerformClick()
+                        Application.DoEvents()
+                        Assert.True(boxes.Texts.Contains("تم اضافة البطاقة بنجاح"), String.Join(" | ", boxes.Texts))
+                        Assert.Equal(before + 1, Rows("select * from drarador34").Count)
+                    End Sub)
+    End Sub
+
+    ' Vouchers > journal entry (Form120): an account typed by its number is looked up (name, account) and the saved
+    ' voucher comes back (last voucher) with each line in its columns.
+    <Fact>
+    Public Sub AJournalVoucherTakesAccountsByNumberAndComesBackInItsColumns()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        For Each a In {"2201:B22 صندوق", "2202:B22 رأس المال"}
+                            If Rows("select * from treetable where anumber = '" & a.Split(":"c)(0) & "'").Count = 0 Then
+                                Dim tree = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                tree.ToolStripButton1.PerformClick()
+                                tree.TextBox1.Text = a.Split(":"c)(0) : tree.TextBox2.Text = a.Split(":"c)(1) : tree.ComboBox1.Text = "ميزانية"
+                                tree.RadioButton6.Checked = True
+                                tree.ToolStripButton2.PerformClick()
+                                tree.Close()
+                            End If
+                        Next
+                        ' The voucher options saved once (a new company's user has them empty).
+                        Dim options = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
+                        options.ListBox1.SelectedItem = ProgramFixture.User
+                        options.ToolStripButton2.PerformClick()
+                        options.Close()
+                        Dim voucher = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
+                        Edit(voucher.DataGridView1, 0, "Column8", "2201")
+                        Edit(voucher.DataGridView1, 0, "Column2", "75")
+                        Edit(voucher.DataGridView1, 1, "Column8", "2202")
+                        Edit(voucher.DataGridView1, 1, "Column1", "75")
+                        Assert.Equal("B22 صندوق", CStr(voucher.DataGridView1.Rows(0).Cells("Column7").Value))
+                        Assert.Equal("B22 رأس المال  -2202", CStr(voucher.DataGridView1.Rows(1).Cells("Column13").Value))
+                        voucher.TextBox1.Text = "B22 قيد"
+                        boxes.Texts.Clear()
+                        voucher.ToolStripButton2.PerformClick()
+                        Application.DoEvents()
+                        Assert.Equal(2, Rows("select * from bond1 where bnote = N'B22 قيد'").Count)
+                        voucher.ToolStripButton9.PerformClick()
+                        Application.DoEvents()
+                        Dim line = voucher.DataGridView1.Rows(0)
+                        Assert.Equal("2201", CStr(line.Cells("Column8").Value))
+                        Assert.Equal("B22 صندوق", CStr(line.Cells("Column7").Value))
+                        Assert.Equal("B22 صندوق  -2201", CStr(line.Cells("Column13").Value))
+                        Assert.Equal(75, Val(line.Cells("Column2").Value))
+                    End Sub)
+    End Sub
+
+    ' Invoices > sales invoice (Form103 or Form251 as the invoice options choose) and purchase invoice (Form115): an
+    ' item code typed in the code column fills the line's name.
+    <Theory>
+    <InlineData("ButtonItem0402", "0", "Form103")>
+    <InlineData("ButtonItem0402", "1", "Form251")>
+    <InlineData("ButtonItem0405", "0", "Form115")>
+    Public Sub AnItemCodeTypedFillsItsLine(item As String, b785 As String, screen As String)
+        Dim f = Company()
+        Dim was = {bas750, bas653, bas785}
+        bas750 = "0" : bas653 = "1" : bas785 = b785
+        Try
+            WithAccounts(Sub() WithScreens(Sub(boxes)
+                                               Dim inv = Opened(screen, Sub() ProgramFixture.ClickMenu(f, item))
+                                               Dim grid = CType(inv.GetType().GetProperty("DataGridView1", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(inv), DataGridView)
+                                               Assert.True(grid.Rows.Count > 0, String.Join(" | ", boxes.Texts))
+                                               Edit(grid, 0, "Column1", "2211")
+                                               Assert.True("B22 قلم" = CStr(grid.Rows(0).Cells("Column2").Value), String.Join(" | ", boxes.Texts) & " / " & String.Join(" | ", grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) grid.Columns(c.ColumnIndex).Name & "=" & CStr(c.Value & ""))) & " / " & String.Join(",", Rows("select mnumber, mname, mchek from treetable1").Select(Function(r) String.Join(":", r.ItemArray))))
+                                           End Sub))
+        Finally
+            bas750 = was(0) : bas653 = was(1) : bas785 = was(2)
+        End Try
+    End Sub
+
+    ' Stores > item stocktaking (Form39): the run label runs the count, for all items and stores with no filter.
+    <Fact>
+    Public Sub TheStockCountRuns()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim count = CType(Opened("Form39", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0601")), Form39)
+                        count.Label9.Text = ""
+                        count.Label3.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(count.Label3, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Assert.Equal("عام", count.Label9.Text)
+                        Assert.Equal("لجميع المواد وجميع المستودعات", count.Label12.Text)
+                    End Sub)
+    End Sub
+
+    ' Account reports > journal book (Form116) opens with all entries chosen and shows them with no message.
+    <Fact>
+    Public Sub TheDayBookRuns()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim book = CType(Opened("Form116", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0704")), Form116)
+                        Assert.True(book.RadioButton3.Checked)
+                        book.DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                        book.DateTimePicker2.Value = New Date(Today.Year, 12, 31)
+                        boxes.Texts.Clear()
+                        book.ToolStripButton1.PerformClick()
+                        Application.DoEvents()
+                        Assert.True(boxes.Texts.Count = 0, String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' The company as FormEventsBTests makes it (financial year, a store), an account for the invoices' options and an
+    ' item (2211, a pen) made in the items directory (Form231).
+    Private Function Company() As Form1
+        Dim f = program.MainForm()
+        If Rows("select * from stores1").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim options = CType(Opened("Form10", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1301")), Form10)
+                            options.DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                            options.ToolStripButton2.PerformClick()
+                        End Sub)
+            Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+        End If
+        If Rows("select * from treetable where anumber = '2203'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            a.ToolStripButton1.PerformClick()
+                            a.TextBox1.Text = "2203" : a.TextBox2.Text = "B22 مبيعات" : a.ComboBox1.Text = "متاجرة"
+                            a.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        If Rows("select * from treetable1 where mnumber = '2211'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = "2211" : d.TextBox18.Text = "B22 قلم" : d.TextBox6.Text = "2.5"
+                            d.ComboBox7.Text = CStr(Rows("select * from treetable where anumber = '2203'").Single()("acom"))
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Return f
+    End Function
+
+    ' Runs the steps with the invoices' accounts (and the sales VAT account the VAT invoices need) linked to the B22
+    ' sales account, as the invoice options set them, and as they were again after.
+    Private Shared Sub WithAccounts(steps As Action)
+        Dim acc = CStr(Rows("select * from treetable where anumber = '2203'").Single()("acom"))
+        Dim was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas656, bas410, bas411, bas412, bas413, bas334, bas338, bas38}
+        m_sel = acc : m_sdis_s = acc : m_tran_s = acc : d_payment = acc : selbox = acc : bas656 = acc
+        bas410 = acc : bas411 = acc : bas412 = acc : bas413 = acc : bas334 = "0" : bas338 = "0" : bas38 = acc
+        Try
+            steps()
+        Finally
+            m_sel = was(0) : m_sdis_s = was(1) : m_tran_s = was(2) : d_payment = was(3) : selbox = was(4) : bas656 = was(5)
+            bas410 = was(6) : bas411 = was(7) : bas412 = was(8) : bas413 = was(9) : bas334 = was(10) : bas338 = was(11) : bas38 = was(12)
+        End Try
+    End Sub
+
+    ' One employee of the kind the support report lists as its technicians (agent 2, not stopped); the other columns
+    ' empty.
+    Private Shared Sub AddTechnician(name As String)
+        Dim cols = Columns("employee")
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("insert into employee (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "@" & c)) & ")", cn)
+            For Each c In cols
+                Dim v = {"enumber=2291", "ename=" & name, "nan=" & name, "agent=2", "chek=0", "taa60=0"}.FirstOrDefault(Function(x) x.StartsWith(c & "="))
+                cmd.Parameters.AddWithValue("@" & c, If(v Is Nothing, "", v.Substring(c.Length + 1)))
+            Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Columns(table As String) As List(Of String)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter("select * from " & table & " where 1 = 0", CSUD).Fill(ds)
+        Return ds.Tables(0).Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName <> "serial").Select(Function(c) c.ColumnName).ToList()
+    End Function
+
+    ''' <summary>Types the text into the grid's cell, as a user does.</summary>
+    Private Shared Sub Edit(g As DataGridView, row As Integer, column As String, text As String)
+        g.CurrentCell = g.Rows(row).Cells(column)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' The form of that type name that the action opens.
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
