@@ -114,6 +114,49 @@ Public Class LayoutTests
         End Try
     End Sub
 
+    ' Invoices > quotation (Form167): the item search panel lists the typed item in its columns, and the ticked item
+    ' goes into the quotation's line.
+    <Fact>
+    Public Sub TheQuotationSearchPanelAddsTheTickedItem()
+        Dim f = Company()
+        WithAccounts(Sub() WithScreens(Sub(boxes)
+                                           Dim quote = CType(Opened("Form167", Sub() ProgramFixture.ClickMenu(f, "ButtonItem54")), Form167)
+                                           quote.ToolStripMenuItem30.PerformClick()
+                                           quote.RadioButton9.Checked = True
+                                           quote.TextBox10.Text = "B22 قلم"
+                                           Application.DoEvents()
+                                           Dim found = quote.DataGridView2.Rows(0)
+                                           Assert.True("2211" = CStr(found.Cells("Column54").Value), String.Join(" | ", boxes.Texts))
+                                           Assert.Equal("B22 قلم", CStr(found.Cells("Column30").Value))
+                                           found.Cells("Column53").Value = True
+                                           quote.Button1.PerformClick()
+                                           Application.DoEvents()
+                                           Assert.Equal("2211", CStr(quote.DataGridView1.Rows(0).Cells("Column1").Value))
+                                       End Sub))
+    End Sub
+
+    ' Stores > price list (Form43): the items listed are ticked, and Print stages the ticked rows and opens the preview.
+    <Fact>
+    Public Sub ThePriceListPrintsTheTickedItems()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim picture = f.Controls.Find("PictureBox3", True).Single()
+                        Opened("Form69", Sub() picture.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(picture, {EventArgs.Empty})).Close()
+                        Dim list = CType(Opened("Form43", Sub() ProgramFixture.ClickMenu(f, "ButtonItem85")), Form43)
+                        list.RadioButton2.Checked = True
+                        list.ToolStripButton1.PerformClick()
+                        Dim row = list.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Column54").Value) = "2211")
+                        Assert.Equal(True, row.Cells(0).Value)
+                        boxes.Texts.Clear()
+                        Using New PrintDialogs
+                            Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                            list.ToolStripButton2.PerformClick()
+                            Application.DoEvents()
+                            Assert.True(Application.OpenForms.Cast(Of Form)().Except(before).Any(Function(x) x.GetType().Name = "Form76"), String.Join(" | ", boxes.Texts))
+                        End Using
+                    End Sub)
+    End Sub
+
     ' Stores > item stocktaking (Form39): the run label runs the count, for all items and stores with no filter.
     <Fact>
     Public Sub TheStockCountRuns()
@@ -239,6 +282,25 @@ Public Class LayoutTests
             End Try
         End Using
     End Sub
+
+    ' Cancels the print dialog the preview opens once its report is shown.
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
 
     ' The form of that type name that the action opens.
     Private Shared Function Opened(screen As String, action As Action) As Form
