@@ -532,6 +532,7 @@ Partial Public Class Form263
             ' partial search.
             If kk2 = "0" Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
+                TextBox2.Text = data_row2("acom")
                 ' The typed value is replaced by trea11 of the matched row.
                 TextBox20.Text = data_row2("trea11")
                 ' trea3 sets the payment choice: 0 leaves ComboBox1 free, 1 locks it to Cash, and
@@ -549,7 +550,7 @@ Partial Public Class Form263
                 ToolStripComboBox3.Text = data_row2("trea14")
                 ' Prev receives the invoice date as text in yyyy/MM/dd form.
                 datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
-                Prev(TextBox20.Text.Trim, datese22, ComboBox3.Text, now_orderz)
+                Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
 
                 ComboBox6.Text = data_row2("trea1")
                 ListBox2.Visible = False
