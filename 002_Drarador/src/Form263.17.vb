@@ -105,6 +105,9 @@ Partial Public Class Form263
             dis = "0"
             Get_number("bill2")
             paypay4 = 0
+            m_count4 = Modify_table(bas249)
+            m_count4 = Modify_table(m_count4)
+            m_count4 = Modify_table(m_count4)
 
             ' cr11 is the last row index and is included. Some rows get pio = "1" and write
             ' nothing in the block below: those whose Column2 is empty or null, and those whose
@@ -536,9 +539,6 @@ Partial Public Class Form263
             name1 = Modify_table(TextBox2.Text.Trim)
             name1 = Modify_table(name1)
             name1 = Modify_table(name1)
-            m_count4 = Modify_table(bas249)
-            m_count4 = Modify_table(m_count4)
-            m_count4 = Modify_table(m_count4)
             m_count2 = Modify_table(ComboBox8.Text)
             m_count2 = Modify_table(m_count2)
             m_count2 = Modify_table(m_count2)
