@@ -66,7 +66,12 @@ Partial Public Class Form146
         End Try
     End Sub
     Public Sub lod_cc1(t1 As String)
-
+        ' The delivery invoice t1 of branch inv_recp2 and store ff166_t2 (as Form166 showed it) is
+        ' loaded as typing its number does.
+        TextBox2.Text = t1
+        ComboBox2.Text = inv_recp2
+        Label1.Text = ff166_t2
+        TextBox2_KeyPress(TextBox2, New KeyPressEventArgs(Chr(13)))
     End Sub
     Public Sub lod_cc(t1 As String, t2 As String)
 

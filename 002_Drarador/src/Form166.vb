@@ -374,14 +374,14 @@ Public Class Form166
     End Sub
 
     ''' <summary>
-    ''' Hands the shown invoice number and branch to Form146 through oo1 and oo3, with oo4 set to 1.
-    ''' This form closes before Form146 opens.
+    ''' Hands the shown invoice number and branch to Form146 through inv_recp1 and inv_recp2, with
+    ''' inv_recp3 set to "drarador" (a delivery order). This form closes before Form146 opens.
     ''' </summary>
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         Try
-            oo1 = Label4.Text
-            oo3 = Label8.Text
-            oo4 = 1
+            inv_recp1 = Label4.Text
+            inv_recp2 = Label8.Text
+            inv_recp3 = "drarador"
             ButtonX2_Click(sender, e)
             Dim newF146 As New Form146
             newF146.Show()
