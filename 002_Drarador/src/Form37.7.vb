@@ -107,9 +107,11 @@ Partial Public Class Form37
                     MsgBox("الرجاء التحقق من حساب صندوق فاتورة نقطة بيع", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                     Exit Sub
                 Else
-                    ' Unlike the other two accounts, this value goes into the query as it stands,
-                    ' with no Modify_table passes.
-                    query3 = "select top 1 * from " & bas162 & ""
+                    Dim xs As String
+                    xs = Modify_table(bas162)
+                    xs = Modify_table(xs)
+                    xs = Modify_table(xs)
+                    query3 = "select top 1 * from " & xs & ""
                     data_adapter3 = New SqlDataAdapter(query3, CSUD)
                     data_set3 = New DataSet
                     data_adapter3.Fill(data_set3)
