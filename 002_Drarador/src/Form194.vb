@@ -350,7 +350,7 @@ Public Class Form194
 
     Private Sub ToolStripButton6_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton6.Click
         Try
-            strSQL4 = "select * from libraa02 order by taa01"
+            strSQL4 = "select * from unites order by unumber"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet()
             data_adapter4.Fill(data_set4)
@@ -358,7 +358,7 @@ Public Class Form194
             If kk4 >= 0 Then
                 data_row4 = data_set4.Tables(0).Rows(0)
                 Dim taab1 As Integer
-                taab1 = data_row4.Item("taa01")
+                taab1 = data_row4.Item("unumber")
                 lod_card(taab1)
             Else
                 ' With no rows the form falls back to a fresh card.
@@ -371,7 +371,7 @@ Public Class Form194
 
     Private Sub ToolStripButton9_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton9.Click
         Try
-            strSQL4 = "select * from libraa02 order by taa01"
+            strSQL4 = "select * from unites order by unumber"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet()
             data_adapter4.Fill(data_set4)
@@ -379,7 +379,7 @@ Public Class Form194
             If kk4 >= 0 Then
                 data_row4 = data_set4.Tables(0).Rows(kk4)
                 Dim taab1 As Integer
-                taab1 = data_row4.Item("taa01")
+                taab1 = data_row4.Item("unumber")
                 lod_card(taab1)
             Else
                 ToolStripButton1_Click(sender, e)
@@ -398,7 +398,7 @@ Public Class Form194
     Private Sub ToolStripButton8_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton8.Click
         Try
             Dim taab1 As Integer
-            strSQL4 = "select * from libraa02 order by taa01"
+            strSQL4 = "select * from unites order by unumber"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet()
             data_adapter4.Fill(data_set4)
@@ -406,9 +406,9 @@ Public Class Form194
             If kk4 >= 0 Then
                 data_row4 = data_set4.Tables(0).Rows(kk4)
 
-                taab1 = Val(data_row4.Item("taa01"))
+                taab1 = Val(data_row4.Item("unumber"))
             End If
-            ' Next moves only while the following number does not exceed the largest taa01; with
+            ' Next moves only while the following number does not exceed the largest unumber; with
             ' no rows taab1 stays 0 and the click does nothing.
             If taab1 >= Val(ToolStripTextBox1.Text.Trim) + 1 Then
                 lod_card(Val(ToolStripTextBox1.Text.Trim) + 1)
@@ -420,6 +420,8 @@ Public Class Form194
 
     Private Sub ToolStripButton3_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton3.Click
         Try
+            ' A fresh card (serial 0) has no stored unit to delete.
+            If lode_unet_ser = 0 Then Exit Sub
             If MessageBox.Show("هل تريد حذف البطاقة بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) = DialogResult.OK Then
 
                 ' Delete targets the serial of the loaded card, not the number shown in the box.
