@@ -83,12 +83,13 @@ Public Class Form100
             f10.Show()
             Exit Sub
         End If
-        ' The first store in sdef order is shown as a blank entry, which the report reads as all
-        ' warehouses. The rest show their sname.
+        ' A blank entry before the first store, which the report reads as all warehouses, then
+        ' every store's sname.
         For i = 0 To kk2
             data_row2 = data_set2.Tables(0).Rows(i)
             If i = 0 Then
                 ComboBox2.Items.Add(" ")
+                ComboBox2.Items.Add(data_row2("sname"))
             Else
                 ComboBox2.Items.Add(data_row2("sname"))
             End If
@@ -482,8 +483,8 @@ Public Class Form100
                 amo = DataGridView1.Rows(b).Cells(7).Value
                 z1 = z1 + amo
             Next
-            ' Label3 gets the total cost from column 7, and Label7 gets the total shortage from
-            ' column 4, which is zero or negative.
+            ' Label3 gets the total cost from column 7, and Label7 gets the total shortage (zero or
+            ' negative) or surplus from column 4.
             Label3.Text = z1.ToString(countn)
             Label7.Text = yy11.ToString(countn)
             coloring_rows_DataGridView(DataGridView1)
@@ -649,8 +650,9 @@ Public Class Form100
                 End If
                 ' An item is listed when its balance is at or below the limit, so re1 is zero or
                 ' negative. For example, balance 12 and limit 15 give re1 = -3. With mmed 2.5, mu
-                ' = -7.5 and the total column shows 7.5.
-                If re1 <= 0 Then
+                ' = -7.5 and the total column shows 7.5. In the surplus report (mshorty 2) it is
+                ' listed when its balance is above the limit instead.
+                If re1 <= 0 And mshorty <> 2 Or re1 > 0 And mshorty = 2 Then
                     ' row1 starts at -1 for each report and is raised before each Rows.Add, so it
                     ' always indexes the row just added.
                     row1 = row1 + 1
@@ -669,8 +671,7 @@ Public Class Form100
                     DataGridView1.Item(4, row1).Value = re1.ToString(countn)
                     DataGridView1.Item(5, row1).Value = unit1
                     DataGridView1.Item(6, row1).Value = med1.ToString(countn)
-                    ' mu is zero or negative on every listed row, so its absolute value is shown
-                    ' as the cost of the shortage.
+                    ' The absolute value of mu is shown as the cost of the shortage or surplus.
                     DataGridView1.Item(7, row1).Value = Math.Abs(mu).ToString(countn)
                     DataGridView1.Item(8, row1).Value = stor1
                 End If
@@ -689,7 +690,7 @@ Public Class Form100
                 If CheckBox3.Checked = False And amo1 = 0 Then
                     Exit Function
                 End If
-                If re1 <= 0 Then
+                If re1 <= 0 And mshorty <> 2 Or re1 > 0 And mshorty = 2 Then
                     row1 = row1 + 1
                     DataGridView1.Rows.Add()
                     DataGridView1.Item(0, row1).Value = code1
@@ -717,7 +718,7 @@ Public Class Form100
                 If CheckBox3.Checked = False And amo1 = 0 Then
                     Exit Function
                 End If
-                If re1 <= 0 Then
+                If re1 <= 0 And mshorty <> 2 Or re1 > 0 And mshorty = 2 Then
                     row1 = row1 + 1
                     DataGridView1.Rows.Add()
                     DataGridView1.Item(0, row1).Value = code1
