@@ -1348,7 +1348,7 @@ Partial Public Class Form231
     ''' <summary>
     ''' Writes the item page over its row (serial a_seri), as Form62's up_m. A changed name, code or
     ''' unit renames the item's movement table (rename_table) and carries the new values into its
-    ''' rows and into the accounts' tables through Form62's update_mat_treetable1 and
+    ''' rows and into the invoices' lines through Form62's update_mat_treetable1 and
     ''' update_acount4; the parts and sub-barcodes are written again.
     ''' </summary>
     Sub up_m()
@@ -1404,15 +1404,10 @@ Partial Public Class Form231
             If oldt <> newt Then rename_table(oldt, newt)
             Dim f62 As New Form62
             f62.update_mat_treetable1(newt, old_mcom, old_num1, old_u1, old_num2, old_u2, old_num3, old_u3, mcom, v("mnumber"), v("unite1"), v("trem10"), v("unite2"), v("trem11"), v("unite3"))
-            strSQL2 = "select * from treetable"
-            data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
-            data_set2 = New DataSet
-            data_adapter2.Fill(data_set2)
-            kk2 = data_set2.Tables(0).Rows.Count - 1
-            For i As Integer = 0 To kk2
-                data_row2 = data_set2.Tables(0).Rows(i)
-                f62.update_acount4(data_row2("acom"), old_mcom, mcom, v("mname"), v("mnumber"), old_u1, old_u2, old_u3)
-            Next
+            f62.update_acount4("bill", old_mcom, mcom, v("mname"), v("mnumber"), old_u1, old_u2, old_u3)
+            f62.update_acount4("bill2", old_mcom, mcom, v("mname"), v("mnumber"), old_u1, old_u2, old_u3)
+            f62.update_acount4("bill3", old_mcom, mcom, v("mname"), v("mnumber"), old_u1, old_u2, old_u3)
+            f62.update_acount4("bill4", old_mcom, mcom, v("mname"), v("mnumber"), old_u1, old_u2, old_u3)
             f62.Dispose()
         End If
         delet_record11("drarador009", "taa01", old_mcom)
