@@ -307,6 +307,7 @@ Partial Friend Class Session
         Else
             If w0 = "insert" Then AddColumnList(t)
             Dim r = Db.Execute(Rewrite(t, vars), vars), command = Array.IndexOf({"insert", "delete", "update"}, w0)
+            If command <> 1 AndAlso command >= 0 Then EmptyToZero(t, vars)
             If r.Names.Count > 0 Then
                 SendRows(r)
             Else
@@ -356,6 +357,23 @@ Partial Friend Class Session
         Next
         list.Add(New Token("o"c, ")"))
         t.InsertRange(v, list)
+    End Sub
+
+    ''' <summary>After an INSERT or UPDATE that was handed '': SQL Server stores '' in an int, bit, float, real or
+    ''' money column as 0, while SQLite keeps the text, so those columns' '' become 0.</summary>
+    Private Sub EmptyToZero(t As List(Of Token), vars As Dictionary(Of String, Object))
+        If Not t.Any(Function(x) x.Kind = "s"c AndAlso x.Text = "") AndAlso Not vars.Values.Any(Function(v) TypeOf v Is String AndAlso CStr(v) = "") Then Return
+        Dim k = If(t(0).Is("insert") AndAlso t.Count > 1 AndAlso t(1).Is("into"), 2, 1)
+        While k + 2 < t.Count AndAlso t(k + 1).Is(".")
+            k += 2
+        End While
+        If k >= t.Count Then Return
+        Dim table = New Token("q"c, t(k).Text).ToString()
+        For Each c In Db.Execute("SELECT name, type FROM pragma_table_info(@t)", NewVars("@t", t(k).Text)).Rows
+            If Not Regex.IsMatch(CStr(c(1)), "^\s*(int|bigint|smallint|tinyint|bit|float|real|money|smallmoney)\b", RegexOptions.IgnoreCase) Then Continue For
+            Dim col = New Token("q"c, CStr(c(0))).ToString()
+            Db.Execute("UPDATE " & table & " SET " & col & " = 0 WHERE typeof(" & col & ") = 'text' AND " & col & " = ''")
+        Next
     End Sub
 
     ''' <summary>ALTER TABLE t ADD c type, ... (all or none) | ALTER COLUMN c type | DROP COLUMN c.</summary>
