@@ -784,6 +784,8 @@ Public Class Form69
                     "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                data_adapter3.Fill(data_set3)
+                lode_ser4 = data_set3.Tables(0).Rows(0)("serial")
 
 
                 Label5.Text = mat_name
@@ -901,6 +903,8 @@ Public Class Form69
                         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    data_adapter3.Fill(data_set3)
+                    lode_ser4 = data_set3.Tables(0).Rows(0)("serial")
 
                     Label5.Text = mat_name
                     TextBox1.Text = ""
@@ -1011,6 +1015,8 @@ Public Class Form69
                         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    data_adapter3.Fill(data_set3)
+                    lode_ser4 = data_set3.Tables(0).Rows(0)("serial")
 
                     Label5.Text = mat_name
                     TextBox8.Text = ""
