@@ -639,14 +639,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Log-in of GroupBox1: checks the user chosen in ComboBox10 and the password in TextBox2 against
+    ''' Log-in of GroupBox1: checks the user chosen in ComboBox10 (only an active one, uc190 1, as the list offers) and the password in TextBox2 against
     ''' user_gaid of the database chosen in ComboBox4 (CSUD is already set by ComboBox4), loads that
     ''' user's rights and settings, records the opening in data_base and opens the menus the rights
     ''' allow; chek_ver then applies the edition.
     ''' </summary>
     Private Sub Process7_Exited(sender As Object, e As EventArgs) Handles Process7.Exited
         Try
-            strSQL2 = "select * from user_gaid where uname = @uname"
+            strSQL2 = "select * from user_gaid where uname = @uname and uc190 = '1'"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_adapter2.SelectCommand.Parameters.AddWithValue("@uname", ComboBox10.Text.Trim)
             data_set2 = New DataSet
