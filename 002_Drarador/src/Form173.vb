@@ -172,6 +172,7 @@ Public Class Form173
                             ' cells stay blank and the call still counts as open.
                             If kk5 >= 0 Then
                                 data_row5 = data_set5.Tables(0).Rows(kk5)
+                                data_row3 = data_row5
                                 t_number = data_row5("taa01")
                                 t_date = data_row5("taa18")
                                 r_status = data_row5("taa28")
@@ -187,6 +188,8 @@ Public Class Form173
                     Else
                         c_status = 0
                         t_number = ""
+                        t_date = ""
+                        data_row3 = data_set3.Tables(0).NewRow()
                         r_status = ""
                         t_status = ""
                     End If
