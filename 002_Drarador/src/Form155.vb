@@ -48,6 +48,9 @@ Public Class Form155
 
     Private Sub ComboBox7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox7.SelectedIndexChanged
         Try
+            ' Its own query data: under Mono the Load's ComboBox7.Text raises this handler while
+            ' Load is still walking the city rows of the form's data_set1.
+            Dim strSQL1 As String, data_adapter1 As SqlClient.SqlDataAdapter, data_set1 As DataSet, kk1 As Integer, data_row1 As DataRow, nnc As String
             ' Clear first so districts of the previously chosen city do not remain.
             ComboBox8.Items.Clear()
             strSQL1 = "select * from qq2 where taa02 = @taa02 and taa12 =3 order by taa03"
