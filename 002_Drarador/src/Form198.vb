@@ -548,7 +548,7 @@ Public Class Form198
 
     Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs) Handles ToolStripButton6.Click
         Try
-            strSQL4 = "select * from libraa02 order by taa01"
+            strSQL4 = "select * from libraa08 order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
@@ -568,7 +568,7 @@ Public Class Form198
     End Sub
     Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs) Handles ToolStripButton9.Click
         Try
-            strSQL4 = "select * from libraa02 order by taa01"
+            strSQL4 = "select * from libraa08 order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
@@ -596,7 +596,7 @@ Public Class Form198
     Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs) Handles ToolStripButton8.Click
         Try
             Dim yy As Integer
-            strSQL4 = "select * from libraa02 order by taa01"
+            strSQL4 = "select * from libraa08 order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
