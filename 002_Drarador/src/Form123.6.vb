@@ -34,7 +34,7 @@ Partial Public Class Form123
             If namedd = selected_mat Then
             Else
                 chk_name(TextBox19.Text.Trim, TextBox18.Text.Trim, se)
-                ' useid 1 flags the id box and 2 the name box; it is reset to 0 before leaving so
+                ' useid 1 flags the id box and 3 the name box; it is reset to 0 before leaving so
                 ' the next attempt starts clean.
                 If useid = 1 Then
                     useid = 0
@@ -45,7 +45,7 @@ Partial Public Class Form123
                     Exit Sub
 
                 End If
-                If useid = 2 Then
+                If useid = 3 Then
                     useid = 0
                     TextBox18.Select()
                     TextBox18.Focus()
@@ -195,7 +195,6 @@ Partial Public Class Form123
                 Exit Sub
 
             End If
-            ' In this method the name box is flagged by useid 3, not 2 as in up_m.
             If useid = 3 Then
                 useid = 0
                 TextBox18.Select()

@@ -8,7 +8,7 @@ Partial Public Class Form123
             ' For example, name "Sales" and code "12" give "Sales -12".
             namedd = TextBox2.Text.Trim & " -" & TextBox1.Text.Trim
             nodeup = ""
-            ' chk_name reports through useid. A value of 1 flags the code in TextBox1 and 2 flags
+            ' chk_name reports through useid. A value of 1 flags the code in TextBox1 and 3 flags
             ' the name in TextBox2. Any other value lets the save go ahead.
             chk_name(TextBox1.Text.Trim, TextBox2.Text.Trim, 0)
 
@@ -17,7 +17,7 @@ Partial Public Class Form123
                 useid = 0
                 TextBox1.Select() : TextBox1.Focus() : TextBox1.SelectAll()
                 Label7.BackColor = Color.Red
-            ElseIf useid = 2 Then
+            ElseIf useid = 3 Then
                 useid = 0
                 TextBox2.Select() : TextBox2.Focus() : TextBox2.SelectAll()
                 Label8.BackColor = Color.Red
