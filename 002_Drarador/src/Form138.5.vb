@@ -175,13 +175,13 @@ Partial Public Class Form138
             ' without doubling rows.
             ListView1.Items.Clear()
             ' Filters are tried in a fixed order: group (taa16), then company (taa15), then
-            ' show-all ("عرض الكل"), then category (taa06). Any higher filter that is set hides
-            ' the ones below it.
+            ' show-all ("عرض الكل", or no filter at all), then category (taa06). Any higher filter
+            ' that is set hides the ones below it.
             If ToolStripComboBox2.Text.Trim <> "" Then
                 strSQL3 = "select * from drarador027 where taa16 = @taa16 order by taa65"
             ElseIf ToolStripComboBox3.Text.Trim <> "" Then
                 strSQL3 = "select * from drarador027 where taa15 = @taa15 order by taa65"
-            ElseIf ToolStripComboBox1.Text = "عرض الكل" Then
+            ElseIf ToolStripComboBox1.Text = "عرض الكل" Or ToolStripComboBox1.Text.Trim = "" Then
                 strSQL3 = "select * from drarador027 order by taa65"
             ElseIf ToolStripComboBox1.Text.Trim <> "" And ToolStripComboBox3.Text.Trim = "" Then
                 strSQL3 = "select * from drarador027 where taa06 = @taa06 order by taa65"
