@@ -9,7 +9,7 @@ Partial Public Class Form101
 
     Private Sub Form101_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            TextBox3.Text = box
+            TextBox3.Text = dai_box
             ' A Focus in Load does nothing on Windows (the screen is not shown and active yet); Mono focuses at once,
             ' raising TextBox1's Enter before the setup below.
             If ActiveForm Is Me Then TextBox1.Focus()
@@ -105,14 +105,14 @@ Partial Public Class Form101
             MenuItem7.Enabled = False
             MenuItem8.Enabled = False
 
-            If box = "" Then
+            If dai_box = "" Then
                 GroupBox9.Visible = True
                 Button19.Select()
                 Exit Sub
             End If
 
             Dim ds As New DataSet
-            name1 = Modify_table(box)
+            name1 = Modify_table(dai_box)
             name1 = Modify_table(name1)
             name1 = Modify_table(name1)
             Try
