@@ -640,22 +640,22 @@ Public Class Form111
                 If MessageBox.Show("انتبه تعديل شروط العقود السابقة سيقوم بحذف شروط العقود السابقة واستبدالها بالشروط الجديدة لجميع العقود المدخلة هل انت متاكد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) = DialogResult.OK Then
 
 
-                    ' Only mt_abd = 1 is handled here. For any other value, both confirmations
-                    ' pass and nothing changes.
-                    If mt_abd = 1 Then
+                    ' Only the rent contracts' terms (mt_abd = 2, as Form144 opens this screen) are
+                    ' pushed onto the contracts. For any other value, both confirmations pass and
+                    ' nothing changes.
+                    If mt_abd = 2 Then
 
                         mat_name1 = "شروط"
                         ' Removes every drarador012 row whose taa28 is "شروط", across all contracts
                         ' and whatever their taa88. The terms are then rebuilt only for rows with
-                        ' taa88 = '0'.
+                        ' taa88 = '1', the rent contracts Form144 saves.
                         delet_record3("drarador012", "taa28", mat_name1)
 
 
 
                         ' The delete at 838 runs first so that this select returns no term rows.
-                        ' Term rows are written below with taa88 = 0, so any left from an earlier
-                        ' run would match taa88 = '0' and be copied to as if they were contracts.
-                        strSQL3 = "select * from drarador012 where taa88 ='0' order by taa01 "
+                        ' Term rows are written below with taa88 = 0, so they never match taa88 = '1'.
+                        strSQL3 = "select * from drarador012 where taa88 ='1' order by taa01 "
                         data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                         data_set3 = New DataSet
                         data_adapter3.Fill(data_set3)
