@@ -75,8 +75,10 @@ Partial Public Class Form144
                     End If
                     ' This writes the header row, tagged "رأس". Arguments are positional, so their
                     ' order must match the parameter list of insert_record_drarador012 exactly.
+                    ' The amount (TextBox19) goes into taa17 and, as the contract's first payment,
+                    ' into taa43, from which Form161 reads the dues.
                     insert_record_drarador012("drarador012", nnb, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox3.Text.Trim, TextBox2.Text.Trim, TextBox1.Text.Trim, ComboBox4.Text, ComboBox9.Text.Trim, "", TextBox5.Text.Trim, TextBox18.Text.Trim, ComboBox6.Text.Trim, "", datese2, datese1, "", TextBox19.Text.Trim, Label27.Text, 0, "", 0, "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", mmda, "", "", chh2, Val(TextBox20.Text.Trim), "", "", "", "", vda, _
-                    "", "", "", "", "", "", "", "", "", "", _
+                    TextBox19.Text.Trim, "", "", "", "", "", "", "", "", "", _
                     "", "", "", "", ComboBox5.Text, _
                     "", "", "", "", "", "", "", "", "", "", _
                     "", "", "", "0", "0", ComboBox8.Text.Trim, TextBox4.Text.Trim, ComboBox7.Text.Trim, TextBox8.Text.Trim, TextBox6.Text.Trim, TextBox7.Text.Trim, TextBox9.Text.Trim, TextBox11.Text.Trim, TextBox10.Text.Trim, TextBox12.Text.Trim, _
@@ -153,7 +155,7 @@ Partial Public Class Form144
                         ' screen do not survive.
                         delet_record4("drarador012", "taa01", snnb)
                     insert_record_drarador012("drarador012", snnb, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox3.Text.Trim, TextBox2.Text.Trim, TextBox1.Text.Trim, ComboBox4.Text, ComboBox9.Text.Trim, "", TextBox5.Text.Trim, TextBox18.Text.Trim, ComboBox6.Text.Trim, "", datese2, datese1, "", TextBox19.Text.Trim, Label27.Text, 0, "", 0, "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", mmda, "", "", chh2, Val(TextBox20.Text.Trim), "", "", "", "", vda, _
-                    "", "", "", "", "", "", "", "", "", "", _
+                    TextBox19.Text.Trim, "", "", "", "", "", "", "", "", "", _
                     "", "", "", "", ComboBox5.Text, _
                     "", "", "", "", "", "", "", "", "", "", _
                     "", "", "", "0", "0", ComboBox8.Text.Trim, TextBox4.Text.Trim, ComboBox7.Text.Trim, TextBox8.Text.Trim, TextBox6.Text.Trim, TextBox7.Text.Trim, TextBox9.Text.Trim, TextBox11.Text.Trim, _

@@ -197,14 +197,15 @@ Partial Public Class Form144
                 ' Days branch: the end date is the start date plus n days. For example, 1 Jan plus
                 ' 30 gives 31 Jan.
                 DateTimePicker1.Value = DateTimePicker2.Value.AddDays(Val(TextBox18.Text.Trim))
-                ' mmda is the end date moved back by the number of days in TextBox20.
-                mmda = DateTimePicker1.Value.AddDays(Val(TextBox20.Text.Trim) * -1)
+                ' mmda is the end date moved back by the number of days in TextBox20, as yyyy/MM/dd
+                ' text like the other stored dates (Form108 compares it with today's as text).
+                mmda = Format(DateTimePicker1.Value.AddDays(Val(TextBox20.Text.Trim) * -1), "yyyy/MM/dd")
             ElseIf ComboBox6.Text = "شهر" Then
                 ' Months branch: the end date is the start date plus n months minus one day. For
                 ' example, 1 Jan plus 12 gives 31 Dec of the same year.
                 DateTimePicker1.Value = DateTimePicker2.Value.AddMonths(Val(TextBox18.Text.Trim))
                 DateTimePicker1.Value = DateTimePicker1.Value.AddDays(-1)
-                mmda = DateTimePicker1.Value.AddDays(Val(TextBox20.Text.Trim) * -1)
+                mmda = Format(DateTimePicker1.Value.AddDays(Val(TextBox20.Text.Trim) * -1), "yyyy/MM/dd")
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3200")
