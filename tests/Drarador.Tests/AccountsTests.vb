@@ -1,0 +1,202 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+' Issue 24: accounts, vouchers, report texts, users and directories, each job driven from Form1 as a user does it.
+<Collection("program")>
+Public Class AccountsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Chart of accounts (Form113): an edit writes '' into the int column trea10, which SQL Server stores as 0; the
+    ' next two accounts are then added (the stand-in kept the text and every add after an edit stopped with R1052).
+    <Fact>
+    Public Sub TwoAccountsAreAddedAfterAnEdit()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        a.ToolStripButton1.PerformClick()
+                        a.TextBox1.Text = "9241" : a.TextBox2.Text = "AcEdited"
+                        a.ToolStripButton2.PerformClick()
+                        a.TextBox21.Text = "AcEdited"
+                        Raise(a.TextBox21, "OnLeave", EventArgs.Empty)
+                        a.ListBox12.SelectedIndex = 0
+                        Raise(a.ListBox12, "OnDoubleClick", EventArgs.Empty)
+                        a.TextBox2.Text = "AcEditedX"
+                        a.ToolStripButton2.PerformClick()
+                        For Each acc In {"9242:AcAfterOne", "9243:AcAfterTwo"}
+                            a.ToolStripButton1.PerformClick()
+                            a.TextBox1.Text = acc.Split(":"c)(0) : a.TextBox2.Text = acc.Split(":"c)(1)
+                            a.ToolStripButton2.PerformClick()
+                        Next
+                    End Sub)
+        Assert.Single(Rows("select * from treetable where anumber = '9241' and aname = 'AcEditedX'"))
+        Assert.Single(Rows("select * from treetable where anumber = '9242' and aname = 'AcAfterOne'"))
+        Assert.Single(Rows("select * from treetable where anumber = '9243' and aname = 'AcAfterTwo'"))
+    End Sub
+
+    ' Report texts (Form69, opened by a double-click on Form1's logo): the first save of a report's texts for a user
+    ' lands in the row the report's first selection inserted.
+    <Fact>
+    Public Sub AReportsTextsAreKeptAtTheFirstSave()
+        Dim f = program.MainForm()
+        Const report = "ميزان المراجعة لمراكز الكلفة"
+        WithScreens(Sub(boxes)
+                        Dim w = CType(Opened("Form69", Sub() Raise(f.PictureBox3, "OnDoubleClick", EventArgs.Empty)), Form69)
+                        Exec("delete from hamzatt where hamza1 = @r", "@r", report)
+                        w.ListBox2.SelectedItem = ProgramFixture.User
+                        w.ListBox1.SelectedItem = report
+                        w.TextBox6.Text = "RtHeadOffice"
+                        w.ToolStripButton2.PerformClick()
+                    End Sub)
+        Dim row = Rows("select * from hamzatt where hamza1 = N'" & report & "' and hamza15 = '" & ProgramFixture.User & "'").Single()
+        Assert.Equal("RtHeadOffice", CStr(row("hamza4")))
+    End Sub
+
+    ' A user frozen in the users screen (Form212) is refused when the name is typed into the log-in box.
+    <Fact>
+    Public Sub AFrozenUserIsRefusedAtLogIn()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim u = CType(Opened("Form212", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1303")), Form212)
+                        u.ToolStripButton1.PerformClick()
+                        u.TextBox1.Text = "FzFrozen" : u.TextBox2.Text = "4321" : u.TextBox3.Text = "4321"
+                        u.ComboBox4.SelectedItem = "مجمد"
+                        u.ToolStripButton2.PerformClick()
+                        u.ToolStripButton5.PerformClick()
+                    End Sub)
+        Assert.Equal("2", CStr(Rows("select * from user_gaid where uname = 'FzFrozen'").Single()("uc190")))
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0101")
+                ProgramFixture.LogIn(f, "FzFrozen", "4321")
+                Assert.Equal("", data_base_name)
+                Assert.Contains(boxes.Texts, Function(t) t.StartsWith("الرجاء التأكد من اسم المستخدم") OrElse t.StartsWith("Please check the user name"))
+            Finally
+                If data_base_name <> ProgramFixture.Company Then ProgramFixture.LogIn(f, ProgramFixture.User, ProgramFixture.Password)
+            End Try
+        End Using
+        Assert.Equal(ProgramFixture.User, user_name)
+        Assert.Equal(ProgramFixture.Company, data_base_name)
+    End Sub
+
+    ' Employees directory (Form123): a department saved with a name another card already has shows the name
+    ' prompt and is not saved (the save read useid 2 while the check sets 3 for a used name).
+    <Fact>
+    Public Sub ADepartmentWithAUsedNameIsNotSaved()
+        Dim f = program.MainForm()
+        Dim texts As List(Of String) = Nothing
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form123", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0203")), Form123)
+                        d.TabControl1.SelectedTab = d.TabPage2
+                        Application.DoEvents()
+                        d.TextBox1.Text = "9251" : d.TextBox2.Text = "EmDeptOne"
+                        d.ToolStripButton2.PerformClick()
+                        d.ToolStripButton1.PerformClick()
+                        d.TextBox1.Text = "9252" : d.TextBox2.Text = "EmDeptOne"
+                        d.ToolStripButton2.PerformClick()
+                        texts = boxes.Texts
+                    End Sub)
+        Assert.Single(Rows("select * from employee where enumber = '9251'"))
+        Assert.Empty(Rows("select * from employee where enumber = '9252'"))
+        Assert.Contains(texts, Function(t) t.Contains("9251"))
+    End Sub
+
+    ' Address book (Form138): saving a card with no list filter reloads the list with every card (it reran the
+    ' duplicate check's query, which names @nn1).
+    <Fact>
+    Public Sub TheAddressBookListsTheSavedCardWithNoFilter()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim b = CType(Opened("Form138", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0204")), Form138)
+                        b.ToolStripComboBox1.Text = ""
+                        b.TextBox7.Text = "AbNoFilterCard"
+                        Raise(b.TextBox7, "OnLeave", EventArgs.Empty)
+                        b.ComboBox1.Text = "AbClients"
+                        b.ToolStripButton3.PerformClick()
+                        Assert.Contains(b.ListView1.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(1).Text = "AbNoFilterCard")
+                        Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("@nn1"))
+                    End Sub)
+    End Sub
+
+    ' Membership cards (Form198): first and last browse the saved cards.
+    <Fact>
+    Public Sub AMembershipCardIsBrowsed()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim m = CType(Opened("Form198", Sub() ProgramFixture.ClickMenu(f, "ButtonItem99")), Form198)
+                        m.ToolStripButton1.PerformClick()
+                        m.TextBox1.Text = "McBrowsed Member" : m.TextBox31.Text = "0509241111"
+                        m.ToolStripButton2.PerformClick()
+                        m.ToolStripButton6.PerformClick()
+                        m.ToolStripButton9.PerformClick()
+                        Assert.Equal("McBrowsed Member", m.TextBox1.Text)
+                        Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("libraa02"))
+                    End Sub)
+    End Sub
+
+    ' The journal voucher (Form101) takes the journal cash box chosen in the voucher options (Form109) and numbers
+    ' the new voucher (it read a box nothing sets, stopped before numbering and its save failed on the empty number).
+    <Fact>
+    Public Sub TheJournalVoucherIsNumbered()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        a.ToolStripButton1.PerformClick()
+                        a.TextBox1.Text = "9261" : a.TextBox2.Text = "VcTill" : a.RadioButton8.Checked = True
+                        a.ToolStripButton2.PerformClick()
+                        a.Close()
+                        Dim o = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
+                        o.ComboBox2.SelectedItem = "VcTill  -9261"
+                        o.ToolStripButton2.PerformClick()
+                        o.Close()
+                        Dim v = CType(Opened("Form101", Sub() ProgramFixture.ClickMenu(f, "ButtonItem92")), Form101)
+                        Assert.False(v.GroupBox9.Visible)
+                        Assert.Equal("VcTill  -9261", v.TextBox3.Text)
+                        Assert.True(Val(v.TextBox1.Text) >= 1)
+                    End Sub)
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    Private Shared Sub Exec(sql As String, name As String, value As String)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddWithValue(name, value)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' The form of that type name that the action opens.
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+
+    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Application.DoEvents()
+    End Sub
+End Class
