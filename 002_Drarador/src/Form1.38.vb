@@ -834,6 +834,7 @@ Partial Public Class Form1
             insert_table4("stores1")
             insert_table7("unites")
             insert_table53("currency")
+            fix_currency()
             insert_table29("employee")
             insert_table32("diary")
             insert_table_taz("drarador001")

@@ -391,7 +391,7 @@ Partial Class Form115
                     Up_date_mat(DataGridView1.Rows(ty).Cells("Column1").Value, 1)
                     u_name1 = DataGridView1.Rows(ty).Cells("Column1").Value
                     update_mat(u_name1)
-                    Sppr(ty, cr11)
+                    Sppr(ty, kk89)
                     ProgressBar1.Value = ppr
 
                     Delet_record90("libraa19", "taa01", data_row89("bnumber"), "taa04", data_row89("bill40"), "taa07", "Purchases")

@@ -109,7 +109,7 @@ Partial Public Class Form115
                 Dim tr9 As String
                 ' bas66 = 1 only adds the line-discount caption and amount (tr9, rr9). re is
                 ' computed the same way in both branches.
-                If bas66 = 1 Then
+                If bas66 = "1" Then
                     tr9 = "خصم الاسطر"
                     ' Label23 must hold numeric text here. Assigning text to a Decimal converts it
                     ' implicitly and throws on anything else, while Val elsewhere yields 0.

@@ -670,6 +670,7 @@ Partial Public Class Form72
             TextBox216.Text = bas37
             TextBox35.Text = bas38
             TextBox36.Text = bas656
+            TextBox252.Text = bas657
             ComboBox6.Text = dpayp
             ComboBox5.Text = dpayw
             ComboBox10.Text = drepayp

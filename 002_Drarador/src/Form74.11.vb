@@ -69,6 +69,7 @@ Partial Public Class Form74
         data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
         ' With no stores kk2 is -1, so the loop does not run and the column is left empty.
         data_set2 = New DataSet() : data_adapter2.Fill(data_set2) : kk2 = data_set2.Tables(0).Rows.Count - 1
+        DataGridView1.EndEdit()
         Column9.Items.Clear()
         For i = 0 To kk2
             data_row2 = data_set2.Tables(0).Rows(i)

@@ -10,6 +10,7 @@ Public Class Form82
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
             ' Warehouse names must be loaded into the column before any grid rows are filled.
+            DataGridView3.EndEdit()
             Column20.Items.Clear()
             For ii As Integer = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(ii)

@@ -232,11 +232,13 @@ Module Module5
     End Function
 
     Function c_dem(ByVal table_name As String)
+        ' The documents of strmov and of the drarador3N tables are numbered in strmov1 and taa01.
+        Dim n_col As String = If(table_name = "strmov", "strmov1", If(table_name Like "drarador3#", "taa01", "bnumber"))
         Try
             If table_name = "bill9" Then
                 query3 = "select * from " & table_name & " order by bill901"
             Else
-                query3 = "select * from " & table_name & " order by bnumber"
+                query3 = "select * from " & table_name & " order by " & n_col
             End If
             Module5.data_adapter3 = New SqlClient.SqlDataAdapter(query3, Module1.CSUD)
             Module5.data_set3 = New DataSet
@@ -250,7 +252,7 @@ Module Module5
                         If table_name = "bill9" Then
                             Module5.nun = Module5.data_row3.Item("bill901")
                         Else
-                            Module5.nun = Module5.data_row3.Item("bnumber")
+                            Module5.nun = Module5.data_row3.Item(n_col)
                         End If
                         Module5.nun1 = Module5.nun
                         Module5.nuni = 1 + Module5.nuni
@@ -258,7 +260,7 @@ Module Module5
                         If table_name = "bill9" Then
                             Module5.nun = Module5.data_row3.Item("bill901")
                         Else
-                            Module5.nun = Module5.data_row3.Item("bnumber")
+                            Module5.nun = Module5.data_row3.Item(n_col)
                         End If
                         If Module5.nun <> Module5.nun1 Then
                             Module5.nun1 = Module5.nun
