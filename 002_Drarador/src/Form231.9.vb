@@ -584,7 +584,7 @@ Partial Public Class Form231
     End Sub
 
 
-    Private Sub TabControl1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TabControl1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TabControl1.KeyPress
         ' ChrW(27) is the Esc key; it closes both pop-up lists.
         If e.KeyChar = ChrW(27) Then
             ListBox1.Visible = False

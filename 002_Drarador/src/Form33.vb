@@ -1047,7 +1047,7 @@ Public Class Form33
         End If
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click
         ListBox1.Items.Clear()
         ListBox1.Visible = False
     End Sub

@@ -646,11 +646,11 @@ Public Class Form36
         Call delet_record("slowmat")
         Call delet_record("tbalance")
     End Sub
-    Private Sub Label3_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label3_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label3.MouseMove
         Call Label5_MouseMove(sender, e)
         Label3.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
     End Sub
-    Private Sub Label4_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label4_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label4.MouseMove
         Call Label5_MouseMove(sender, e)
         Label4.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class Form37
         TextBox1.Focus()
         TextBox1.Text = ""
     End Sub
-    Private Sub tabItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tabItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabItem1.Click
         PanelEx2.Size = New Size(535, 145)
     End Sub
 

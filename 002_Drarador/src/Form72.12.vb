@@ -6,7 +6,7 @@ Partial Public Class Form72
     ''' Offers matches while typing but never picks one. Even a single match only shows the list,
     ''' and the choice is made in TextBox21_Leave or from the list.
     ''' </summary>
-    Private Sub TextBox21_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox21_TextChanged(sender As Object, e As EventArgs) Handles TextBox21.TextChanged
         If nfff = "0" Then
             Try
                 Dim sql As String
@@ -63,7 +63,7 @@ Partial Public Class Form72
             End Try
         End If
     End Sub
-    Private Sub TextBox21_KeyPress(sender As Object, e As Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox21_KeyPress(sender As Object, e As Windows.Forms.KeyPressEventArgs) Handles TextBox21.KeyPress
         ' Enter runs the same resolve step as leaving the box.
         If e.KeyChar = Chr(13) Then
             TextBox21_Leave(sender, e)
@@ -146,14 +146,14 @@ Partial Public Class Form72
 
     End Sub
 
-    Private Sub ListBox12_Enter(sender As Object, e As EventArgs)
+    Private Sub ListBox12_Enter(sender As Object, e As EventArgs) Handles ListBox12.Enter
         If (ListBox12.Items.Count >= 1) Then
             ' Preselects the first item so Enter in the list picks it without an arrow key first.
             ListBox12.SetSelected(0, True)
         End If
     End Sub
 
-    Private Sub ListBox12_KeyPress(sender As Object, e As Windows.Forms.KeyPressEventArgs)
+    Private Sub ListBox12_KeyPress(sender As Object, e As Windows.Forms.KeyPressEventArgs) Handles ListBox12.KeyPress
         If e.KeyChar = Chr(13) Then
             ListBox12_DoubleClick(sender, e)
         End If
@@ -416,12 +416,12 @@ Partial Public Class Form72
         nfff = "0"
 
     End Sub
-    Private Sub ListBox13_Enter(sender As Object, e As EventArgs)
+    Private Sub ListBox13_Enter(sender As Object, e As EventArgs) Handles ListBox13.Enter
         If (ListBox13.Items.Count >= 1) Then
             ListBox13.SetSelected(0, True)
         End If
     End Sub
-    Private Sub ListBox13_KeyPress(sender As Object, e As Windows.Forms.KeyPressEventArgs)
+    Private Sub ListBox13_KeyPress(sender As Object, e As Windows.Forms.KeyPressEventArgs) Handles ListBox13.KeyPress
         If e.KeyChar = Chr(13) Then
             ListBox13_DoubleClick(sender, e)
         End If

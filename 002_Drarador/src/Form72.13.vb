@@ -114,7 +114,7 @@ Partial Public Class Form72
             TextBox226.Text = ""
         End If
     End Sub
-    Private Sub TextBox77_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox77_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox77.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             TextBox77_Leave(sender, e)
         End If
@@ -458,12 +458,12 @@ Partial Public Class Form72
         ListBox36.Visible = False
         nfff = "0"
     End Sub
-    Private Sub ListBox36_Enter(sender As Object, e As EventArgs)
+    Private Sub ListBox36_Enter(sender As Object, e As EventArgs) Handles ListBox36.Enter
         If ListBox36.Items.Count >= 1 Then
             ListBox36.SetSelected(0, True)
         End If
     End Sub
-    Private Sub ListBox36_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ListBox36_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ListBox36.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
             ListBox36_DoubleClick(sender, e)
         End If

@@ -36,7 +36,7 @@ Partial Public Class Form72
         TextBox7.SelectionLength = "0"
     End Sub
 
-    Private Sub Label70_Click(sender As Object, e As EventArgs)
+    Private Sub Label70_Click(sender As Object, e As EventArgs) Handles Label70.Click
         ListBox36.Items.Clear()
         ' Same query and filling as Label19_Click, but into ListBox36, with focus returned to
         ' TextBox77.
@@ -168,7 +168,7 @@ Partial Public Class Form72
     ''' <summary>
     ''' Checkbox options are stored as the strings "1" and "0", not as Boolean values.
     ''' </summary>
-    Private Sub CheckBox73_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox73_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox73.CheckedChanged
         If CheckBox73.Checked Then
             bbar = "1"
         ElseIf Not CheckBox73.Checked Then
@@ -192,7 +192,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox128_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox128_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox128.CheckedChanged
         If CheckBox128.Checked Then
             bas94 = "1"
         ElseIf Not CheckBox128.Checked Then
@@ -224,7 +224,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox133_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox133_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox133.CheckedChanged
         If CheckBox133.Checked Then
             bas108 = "1"
         ElseIf Not CheckBox133.Checked Then
@@ -240,7 +240,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox134_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox134_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox134.CheckedChanged
         If CheckBox134.Checked Then
             bas105 = "1"
         ElseIf Not CheckBox134.Checked Then
@@ -256,7 +256,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox132_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox132_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox132.CheckedChanged
         If CheckBox132.Checked Then
             bas107 = "1"
         ElseIf Not CheckBox132.Checked Then
@@ -272,7 +272,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox131_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox131_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox131.CheckedChanged
         If CheckBox131.Checked Then
             bas109 = "1"
         ElseIf Not CheckBox131.Checked Then
@@ -288,7 +288,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox129_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox129_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox129.CheckedChanged
         If CheckBox129.Checked Then
             bas110 = "1"
         ElseIf Not CheckBox129.Checked Then
@@ -336,7 +336,7 @@ Partial Public Class Form72
     ''' Same caption-to-code mapping as ComboBox17, written to bas95. The trimmed caption itself is
     ''' kept in pmonytt.
     ''' </summary>
-    Private Sub ComboBox29_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox29_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox29.SelectedIndexChanged
         pmonytt = ComboBox29.Text.Trim
         If pmonytt = "مستهلك" Then
             bas95 = "0"

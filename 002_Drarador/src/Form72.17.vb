@@ -96,7 +96,7 @@ Partial Public Class Form72
     ''' <summary>
     ''' Enter runs the same resolution as leaving the field, so both ways give the same result.
     ''' </summary>
-    Private Sub TextBox31_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox31_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox31.KeyPress
 
         If e.KeyChar = Chr(13) Then
             TextBox31_Leave(sender, e)
@@ -248,7 +248,7 @@ Partial Public Class Form72
     ''' <summary>
     ''' Same search as TextBox31_TextChanged, filling ListBox32.
     ''' </summary>
-    Private Sub TextBox30_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox30_TextChanged(sender As Object, e As EventArgs) Handles TextBox30.TextChanged
 
         If nfff = "0" Then
 
@@ -320,7 +320,7 @@ Partial Public Class Form72
 
     End Sub
 
-    Private Sub TextBox30_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox30_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox30.KeyPress
 
 
         If e.KeyChar = Chr(13) Then
@@ -427,7 +427,7 @@ Partial Public Class Form72
 
     End Sub
 
-    Private Sub ListBox32_Enter(sender As Object, e As EventArgs)
+    Private Sub ListBox32_Enter(sender As Object, e As EventArgs) Handles ListBox32.Enter
 
         If ListBox32.Items.Count >= 1 Then
 
@@ -437,7 +437,7 @@ Partial Public Class Form72
 
     End Sub
 
-    Private Sub ListBox32_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ListBox32_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ListBox32.KeyPress
 
         If e.KeyChar = Chr(13) Then
             ListBox32_DoubleClick(sender, e)

@@ -252,7 +252,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox176_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox176_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox176.CheckedChanged
         If CheckBox176.Checked = True Then
             bas340 = "1"
         ElseIf CheckBox176.Checked = False Then
@@ -280,7 +280,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox180_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox180_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox180.CheckedChanged
         If CheckBox180.Checked = True Then
             bas345 = "1"
         ElseIf CheckBox180.Checked = False Then
@@ -377,7 +377,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox179_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox179_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox179.CheckedChanged
         If CheckBox179.Checked = True Then
             bas343 = "1"
         ElseIf CheckBox179.Checked = False Then
@@ -393,7 +393,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox178_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox178_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox178.CheckedChanged
         If CheckBox178.Checked = True Then
             bas341 = "1"
         ElseIf CheckBox178.Checked = False Then
@@ -691,7 +691,7 @@ Partial Public Class Form72
         bas430 = Val(TextBox165.Text.Trim)
     End Sub
 
-    Private Sub TextBox145_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox145_TextChanged(sender As Object, e As EventArgs) Handles TextBox145.TextChanged
         If Val(TextBox145.Text.Trim) > 100 Then
             TextBox145.Text = 100
         End If
@@ -713,7 +713,7 @@ Partial Public Class Form72
         bas544 = TextBox193.Text.Trim
     End Sub
 
-    Private Sub TextBox146_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox146_TextChanged(sender As Object, e As EventArgs) Handles TextBox146.TextChanged
         bas349 = TextBox146.Text.Trim
     End Sub
 

@@ -171,7 +171,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub RadioButton62_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton62_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton62.CheckedChanged
         If RadioButton62.Checked = True Then
                 bas348 = "0"
             ElseIf RadioButton61.Checked = True Then
@@ -183,7 +183,7 @@ Partial Public Class Form72
             End If
     End Sub
 
-    Private Sub RadioButton61_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton61_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton61.CheckedChanged
         If RadioButton62.Checked = True Then
             bas348 = "0"
         ElseIf RadioButton61.Checked = True Then
@@ -293,7 +293,7 @@ Partial Public Class Form72
         s_not = ComboBox69.Text
     End Sub
 
-    Private Sub ComboBox31_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox31_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox31.SelectedIndexChanged
         bas102 = ComboBox31.Text
     End Sub
 
@@ -319,7 +319,7 @@ Partial Public Class Form72
     End Sub
 
 
-    Private Sub CheckBox135_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox135_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox135.CheckedChanged
         If CheckBox135.Checked = True Then
             bas106 = "1"
         ElseIf CheckBox135.Checked = False Then
@@ -339,7 +339,7 @@ Partial Public Class Form72
     ''' <summary>
     ''' The trimmed text is stored as is. An empty box gives "".
     ''' </summary>
-    Private Sub TextBox76_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox76_TextChanged(sender As Object, e As EventArgs) Handles TextBox76.TextChanged
         bas99 = TextBox76.Text.Trim
     End Sub
 
@@ -373,7 +373,7 @@ Partial Public Class Form72
     ''' bas98 is "0" for RadioButton47 and "1" for RadioButton48, read from the pair rather than
     ''' from the sender.
     ''' </summary>
-    Private Sub RadioButton48_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton48_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton48.CheckedChanged
         If RadioButton47.Checked = True Then
             bas98 = "0"
         ElseIf RadioButton48.Checked = True Then
@@ -391,7 +391,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub RadioButton47_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton47_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton47.CheckedChanged
         If RadioButton47.Checked = True Then
             bas98 = "0"
         ElseIf RadioButton48.Checked = True Then
@@ -463,7 +463,7 @@ Partial Public Class Form72
     ''' and bas132. Unchecking 119 checks 24, checks 119 again when 128 is checked, or is undone
     ''' when bas132 is not "0".
     ''' </summary>
-    Private Sub CheckBox119_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox119_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox119.CheckedChanged
         If CheckBox119.Checked = True Then
             bas111 = "1"
         Else
@@ -527,7 +527,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox127_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox127_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox127.CheckedChanged
         If CheckBox127.Checked = True Then
             bas96 = "1"
         ElseIf CheckBox127.Checked = False Then
@@ -566,7 +566,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox126_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox126_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox126.CheckedChanged
         If CheckBox126.Checked = True Then
             bas113 = "1"
         ElseIf CheckBox126.Checked = False Then
@@ -584,7 +584,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox124_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox124_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox124.CheckedChanged
         If CheckBox124.Checked = True Then
             bas114 = "1"
         ElseIf CheckBox124.Checked = False Then
@@ -602,7 +602,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox122_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox122_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox122.CheckedChanged
         If CheckBox122.Checked = True Then
             bas115 = "1"
         ElseIf CheckBox122.Checked = False Then
@@ -614,7 +614,7 @@ Partial Public Class Form72
     ''' <summary>
     ''' Mirror of CheckBox24: checking 33 clears 24, and bas112 is set directly as well.
     ''' </summary>
-    Private Sub CheckBox33_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox33_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox33.CheckedChanged
         If CheckBox33.Checked = True Then
             bas132 = "1"
             CheckBox24.Checked = False
@@ -629,7 +629,7 @@ Partial Public Class Form72
     ''' Mirror of the CheckBox71 rule: checking 136 clears 71. bas4 is also written here, so the
     ''' flag matches the box even if no handler runs for CheckBox71.
     ''' </summary>
-    Private Sub CheckBox136_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox136_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox136.CheckedChanged
         If CheckBox136.Checked = True Then
             bas134 = "1"
             CheckBox71.Checked = False
@@ -649,7 +649,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox175_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox175_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox175.CheckedChanged
         If CheckBox175.Checked = True Then
             bas342 = "1"
         ElseIf CheckBox175.Checked = False Then
@@ -667,7 +667,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox121_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox121_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox121.CheckedChanged
         If CheckBox121.Checked = True Then
             bas116 = "1"
         ElseIf CheckBox121.Checked = False Then
@@ -685,7 +685,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox123_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox123_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox123.CheckedChanged
         If CheckBox123.Checked = True Then
             bas117 = "1"
         ElseIf CheckBox123.Checked = False Then
@@ -703,7 +703,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox120_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox120_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox120.CheckedChanged
         If CheckBox120.Checked = True Then
             bas118 = "1"
         ElseIf CheckBox120.Checked = False Then
@@ -849,7 +849,7 @@ Partial Public Class Form72
     ''' <summary>
     ''' This test runs on the untrimmed text, so text of only spaces is stored as "" after trimming.
     ''' </summary>
-    Private Sub TextBox78_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox78_TextChanged(sender As Object, e As EventArgs) Handles TextBox78.TextChanged
         If TextBox78.Text <> "" Then
             bas135 = TextBox78.Text.Trim
         ElseIf TextBox78.Text = "" Then
@@ -885,7 +885,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub TextBox75_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox75_TextChanged(sender As Object, e As EventArgs) Handles TextBox75.TextChanged
         If TextBox75.Text.Trim <> "" Then
             bas133 = TextBox75.Text.Trim
         ElseIf TextBox75.Text = "" Then

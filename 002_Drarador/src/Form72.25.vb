@@ -88,7 +88,7 @@ Partial Public Class Form72
             bas97 = "القياس"
         End If
     End Sub
-    Private Sub CheckBox8_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox8.CheckedChanged
         If CheckBox8.Checked = True Then
             bas138 = "1"
         ElseIf CheckBox8.Checked = False Then
@@ -229,7 +229,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox139_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox139_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox139.CheckedChanged
         If CheckBox139.Checked = True Then
             bas142 = "1"
         ElseIf CheckBox139.Checked = False Then
@@ -305,7 +305,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub TextBox81_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox81_TextChanged(sender As Object, e As EventArgs) Handles TextBox81.TextChanged
         If TextBox81.Text.Trim <> "" Then
             bas145 = TextBox81.Text.Trim
         ElseIf TextBox81.Text = "" Then

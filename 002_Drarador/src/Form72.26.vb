@@ -452,7 +452,7 @@ Partial Class Form72
     ''' Keeps at least one of CheckBox162 and CheckBox159 on. Clearing 162 while 159 is off turns
     ''' 159 on. If 157 is checked, 162 is forced back on instead.
     ''' </summary>
-    Private Sub CheckBox162_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox162_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox162.CheckedChanged
         If CheckBox162.Checked = True Then
             bas257 = "1"
         Else
@@ -466,7 +466,7 @@ Partial Class Form72
                     bas259 = "1"
                 ElseIf CheckBox162.Checked = False And CheckBox157.Checked = True Then
                     bas257 = "1"
-                    ' If this handler is attached, setting Checked re-enters it through the True
+                    ' Setting Checked re-enters this handler through the True
                     ' branch, which only stores "1", so it goes no deeper.
                     CheckBox162.Checked = True
                 End If
@@ -483,7 +483,7 @@ Partial Class Form72
     ''' Mirror of the CheckBox162 rule. Clearing 159 while bas257 is "0" turns 162 back on, so one
     ''' of the pair stays selected.
     ''' </summary>
-    Private Sub CheckBox159_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox159_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox159.CheckedChanged
         If CheckBox159.Checked = True Then
             bas259 = "1"
         Else
@@ -512,7 +512,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox169_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox169_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox169.CheckedChanged
         If CheckBox169.Checked = True Then
             bas261 = "1"
         ElseIf CheckBox169.Checked = False Then
@@ -520,7 +520,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox168_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox168_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox168.CheckedChanged
         If CheckBox168.Checked = True Then
             bas264 = "1"
         ElseIf CheckBox168.Checked = False Then
@@ -544,7 +544,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox167_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox167_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox167.CheckedChanged
         If CheckBox167.Checked = True Then
             bas283 = "1"
         ElseIf CheckBox167.Checked = False Then
@@ -552,7 +552,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox165_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox165_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox165.CheckedChanged
         If CheckBox165.Checked = True Then
             bas284 = "1"
         ElseIf CheckBox165.Checked = False Then
@@ -560,7 +560,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox166_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox166_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox166.CheckedChanged
         If CheckBox166.Checked = True Then
             bas285 = "1"
         ElseIf CheckBox166.Checked = False Then
@@ -568,7 +568,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox158_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox158_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox158.CheckedChanged
         If CheckBox158.Checked = True Then
             bas286 = "1"
         ElseIf CheckBox158.Checked = False Then
@@ -576,7 +576,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox163_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox163_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox163.CheckedChanged
         If CheckBox163.Checked = True Then
             bas287 = "1"
         ElseIf CheckBox163.Checked = False Then
@@ -584,7 +584,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox164_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox164_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox164.CheckedChanged
         If CheckBox164.Checked = True Then
             bas288 = "1"
         ElseIf CheckBox164.Checked = False Then
@@ -611,7 +611,7 @@ Partial Class Form72
     ''' <summary>
     ''' Same empty-box rule as the earlier text boxes, with the default "10".
     ''' </summary>
-    Private Sub TextBox144_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox144_TextChanged(sender As Object, e As EventArgs) Handles TextBox144.TextChanged
         If TextBox144.Text <> "" Then
             bas267 = TextBox144.Text.Trim
         ElseIf TextBox144.Text = "" Then
@@ -638,7 +638,7 @@ Partial Class Form72
     ''' <summary>
     ''' Default "0" when empty.
     ''' </summary>
-    Private Sub TextBox143_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox143_TextChanged(sender As Object, e As EventArgs) Handles TextBox143.TextChanged
         If TextBox143.Text <> "" Then
             bas270 = TextBox143.Text.Trim
         ElseIf TextBox143.Text = "" Then
@@ -646,7 +646,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub TextBox142_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox142_TextChanged(sender As Object, e As EventArgs) Handles TextBox142.TextChanged
         If TextBox142.Text <> "" Then
             bas271 = TextBox142.Text.Trim
         ElseIf TextBox142.Text = "" Then
@@ -681,7 +681,7 @@ Partial Class Form72
     ''' The empty default here is itself an empty string, so an empty box and a cleared box give the
     ''' same value.
     ''' </summary>
-    Private Sub TextBox141_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox141_TextChanged(sender As Object, e As EventArgs) Handles TextBox141.TextChanged
         If TextBox141.Text <> "" Then
             bas274 = TextBox141.Text.Trim
         ElseIf TextBox141.Text = "" Then
@@ -689,7 +689,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub TextBox140_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox140_TextChanged(sender As Object, e As EventArgs) Handles TextBox140.TextChanged
         If TextBox140.Text <> "" Then
             bas275 = TextBox140.Text.Trim
         ElseIf TextBox140.Text = "" Then
@@ -700,7 +700,7 @@ Partial Class Form72
     ''' <summary>
     ''' Default "10" when empty.
     ''' </summary>
-    Private Sub TextBox138_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox138_TextChanged(sender As Object, e As EventArgs) Handles TextBox138.TextChanged
         If TextBox138.Text <> "" Then
             bas276 = TextBox138.Text.Trim
         ElseIf TextBox138.Text = "" Then
@@ -719,7 +719,7 @@ Partial Class Form72
         End If
     End Sub
 
-    Private Sub TextBox137_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox137_TextChanged(sender As Object, e As EventArgs) Handles TextBox137.TextChanged
         If TextBox137.Text <> "" Then
             bas278 = TextBox137.Text.Trim
         ElseIf TextBox137.Text = "" Then

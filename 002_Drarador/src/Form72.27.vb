@@ -11,7 +11,7 @@ Partial Public Class Form72
     ''' Text boxes fall back to a default when empty, and check boxes store "1" or "0". Here the
     ''' test skips Trim, so text of only spaces stores "" after trimming.
     ''' </summary>
-    Private Sub TextBox139_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox139_TextChanged(sender As Object, e As EventArgs) Handles TextBox139.TextChanged
         If TextBox139.Text <> "" Then
             bas279 = TextBox139.Text.Trim
         Else
@@ -77,7 +77,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox160_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox160_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox160.CheckedChanged
         If CheckBox160.Checked = True Then
             bas331 = "1"
         Else
@@ -100,7 +100,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox173_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox173_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox173.CheckedChanged
         If CheckBox173.Checked = True Then
             bas333 = "1"
         Else
@@ -110,7 +110,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox174_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox174_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox174.CheckedChanged
         If CheckBox174.Checked = True Then
             bas334 = "1"
         Else
@@ -120,7 +120,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub CheckBox171_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox171_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox171.CheckedChanged
         If CheckBox171.Checked = True Then
             bas335 = "1"
         Else
@@ -130,7 +130,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub RadioButton57_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton57_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton57.CheckedChanged
         ' Both option handlers compute the same value, so it does not matter which button raised
         ' the event. If neither is checked, bas336 keeps its previous value.
         If RadioButton56.Checked = True Then
@@ -142,7 +142,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub RadioButton56_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton56_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton56.CheckedChanged
         If RadioButton56.Checked = True Then
             bas336 = "0"
         Else
@@ -152,7 +152,7 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub RadioButton59_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton59_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton59.CheckedChanged
         ' Only the button being checked writes bas338. The event raised for the button being
         ' unchecked changes nothing.
         If RadioButton59.Checked = True Then
@@ -160,13 +160,13 @@ Partial Public Class Form72
         End If
     End Sub
 
-    Private Sub RadioButton60_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton60_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton60.CheckedChanged
         If RadioButton60.Checked = True Then
             bas338 = "1"
         End If
     End Sub
 
-    Private Sub CheckBox181_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox181_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox181.CheckedChanged
         If CheckBox181.Checked = True Then
             bas339 = "1"
         Else

@@ -457,6 +457,67 @@ Partial Public Class Form72
             CheckBox74.Checked = (fibashow = "1")
             CheckBox22.Checked = (fidnshow = "1")
             CheckBox31.Checked = (fiunshow = "1")
+            CheckBox176.Checked = (bas340 = "1")
+            CheckBox180.Checked = (bas345 = "1")
+            CheckBox179.Checked = (bas343 = "1")
+            CheckBox178.Checked = (bas341 = "1")
+            CheckBox169.Checked = (bas261 = "1")
+            CheckBox168.Checked = (bas264 = "1")
+            CheckBox167.Checked = (bas283 = "1")
+            CheckBox165.Checked = (bas284 = "1")
+            CheckBox166.Checked = (bas285 = "1")
+            CheckBox158.Checked = (bas286 = "1")
+            CheckBox163.Checked = (bas287 = "1")
+            CheckBox164.Checked = (bas288 = "1")
+            CheckBox162.Checked = (bas257 = "1")
+            CheckBox159.Checked = (bas259 = "1")
+            CheckBox73.Checked = (bbar = "1")
+            CheckBox133.Checked = (bas108 = "1")
+            CheckBox134.Checked = (bas105 = "1")
+            CheckBox132.Checked = (bas107 = "1")
+            CheckBox131.Checked = (bas109 = "1")
+            CheckBox129.Checked = (bas110 = "1")
+            CheckBox85.Checked = (bas6 = "1")
+            CheckBox135.Checked = (bas106 = "1")
+            CheckBox127.Checked = (bas96 = "1")
+            CheckBox126.Checked = (bas113 = "1")
+            CheckBox124.Checked = (bas114 = "1")
+            CheckBox122.Checked = (bas115 = "1")
+            CheckBox136.Checked = (bas134 = "1")
+            CheckBox33.Checked = (bas132 = "1")
+            CheckBox119.Checked = (bas111 = "1")
+            CheckBox175.Checked = (bas342 = "1")
+            CheckBox121.Checked = (bas116 = "1")
+            CheckBox123.Checked = (bas117 = "1")
+            CheckBox120.Checked = (bas118 = "1")
+            CheckBox160.Checked = (bas331 = "1")
+            CheckBox173.Checked = (bas333 = "1")
+            CheckBox174.Checked = (bas334 = "1")
+            CheckBox171.Checked = (bas335 = "1")
+            CheckBox181.Checked = (bas339 = "1")
+            CheckBox8.Checked = (bas138 = "1")
+            CheckBox139.Checked = (bas142 = "1")
+            If bas98 = "0" Then RadioButton47.Checked = True
+            If bas98 = "1" Then RadioButton48.Checked = True
+            If bas336 = "0" Then RadioButton56.Checked = True
+            If bas336 = "1" Then RadioButton57.Checked = True
+            If bas338 = "0" Then RadioButton59.Checked = True
+            If bas338 = "1" Then RadioButton60.Checked = True
+            TextBox145.Text = bas347
+            TextBox146.Text = bas349
+            TextBox144.Text = bas267
+            TextBox143.Text = bas270
+            TextBox142.Text = bas271
+            TextBox141.Text = bas274
+            TextBox140.Text = bas275
+            TextBox138.Text = bas276
+            TextBox137.Text = bas278
+            TextBox139.Text = bas279
+            TextBox76.Text = bas99
+            TextBox78.Text = bas135
+            TextBox75.Text = bas133
+            TextBox81.Text = bas145
+            ComboBox28.Text = bas92
             TextBox200.Text = bas621
             TextBox207.Text = bas603
             TextBox206.Text = bas605

@@ -150,7 +150,7 @@ Partial Public Class Form72
             Update_record27("basics2", "uname", userg, "bas775", bas775, "bas776", bas776, "bas777", bas777, "bas778", bas778)
 
             ProgressBar1.Value = 85
-            ' CheckBox128's handler is attached to no event: run here, it gives bas94 (a number, for Update_record7) from the box.
+            ' Run here as well: a box left untouched leaves bas94 as loaded (empty in a new company), and Update_record7 takes it as a number.
             CheckBox128_CheckedChanged(sender, e)
             Update_record7("basics", userg, bas91, bas92, bas93, bas94, bas95, bas96, bas97, bas98, bas99, bas100, bas101, bas102, bas103, bas104, bas105, bas106, bas107, bas108, bas109, bas110, bas111, bas112, bas113, bas114, bas115, bas116, bas117, bas118, bas119, bas120, bas121, bas122, bas123, bas124, bas125, bas126, bas127, bas128, bas129, bas130, bas131, bas132, bas133)
             ' reselbox, the ComboBox54 text read at the start, is the last value written here.

@@ -681,10 +681,10 @@ Partial Public Class Form72
     Private Sub ComboBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox5.SelectedIndexChanged
         dpayw = Me.ComboBox5.Text.Trim()
     End Sub
-    Private Sub ComboBox30_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox30_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox30.SelectedIndexChanged
         bas91 = Me.ComboBox30.Text.Trim()
     End Sub
-    Private Sub ComboBox28_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox28_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox28.SelectedIndexChanged
         bas92 = Me.ComboBox28.Text.Trim()
     End Sub
     Private Sub ComboBox10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox10.SelectedIndexChanged
@@ -784,7 +784,7 @@ Partial Public Class Form72
             bas8 = "0"
         End If
     End Sub
-    Private Sub CheckBox85_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox85_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox85.CheckedChanged
         If CheckBox85.Checked = True Then
             bas6 = "1"
         ElseIf CheckBox85.Checked = False Then

@@ -74,7 +74,7 @@ Partial Public Class Form88
     End Sub
 
 
-    Private Sub ComboBox7_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox7_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox7.Leave
         Try
             ComboBox8.Items.Clear()
             If ComboBox7.Text.Trim = "" Then
@@ -121,7 +121,7 @@ Partial Public Class Form88
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2312")
         End Try
     End Sub
-    Private Sub ComboBox8_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox8_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox8.Leave
         Try
             ComboBox9.Items.Clear()
             If ComboBox7.Text.Trim = "" Then
@@ -165,14 +165,14 @@ Partial Public Class Form88
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2660")
         End Try
     End Sub
-    Private Sub ComboBox8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox8.TextChanged
         Label64.BackColor = Color.Transparent
     End Sub
     Private Sub TextBox52_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox52.TextChanged
         Label6.BackColor = Color.Transparent
     End Sub
 
-    Private Sub ComboBox12_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox12_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox12.SelectedIndexChanged
         ComboBox13.Items.Clear()
         strSQL1 = "select * from qq2 where taa01 = @taa01 and taa02 = @taa02 and taa03 = @taa03 and taa04 = @taa04 and taa12 = 5 order by taa05"
         data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
@@ -195,7 +195,7 @@ Partial Public Class Form88
         Next
     End Sub
 
-    Private Sub ComboBox9_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox9_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox9.Leave
         Try
             ComboBox10.Items.Clear()
             If ComboBox7.Text.Trim = "" Then
@@ -407,7 +407,7 @@ Partial Public Class Form88
     End Sub
 #End Region
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim c1, c2, c4, c5, c7, c8, c9 As String
         Dim c6 As String = Nothing
         Dim c3 As String = Nothing
