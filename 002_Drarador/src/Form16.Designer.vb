@@ -169,6 +169,7 @@ Partial Class Form16
         'RadioButton3
         '
         Me.RadioButton3.Location = New System.Drawing.Point(8, 33)
+        Me.RadioButton3.Checked = True
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 0

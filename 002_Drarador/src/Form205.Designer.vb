@@ -1090,6 +1090,7 @@ Partial Class Form205
         'RadioButton8
         '
         Me.RadioButton8.Location = New System.Drawing.Point(114, 506)
+        Me.RadioButton8.Checked = True
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 76
@@ -1223,6 +1224,7 @@ Partial Class Form205
         'RadioButton3
         '
         Me.RadioButton3.Location = New System.Drawing.Point(6, 32)
+        Me.RadioButton3.Checked = True
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2

@@ -267,6 +267,7 @@ Partial Class Form35
         'RadioButton1
         '
         Me.RadioButton1.Location = New System.Drawing.Point(8, 445)
+        Me.RadioButton1.Checked = True
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 3
