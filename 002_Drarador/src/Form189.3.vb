@@ -373,7 +373,7 @@ Partial Public Class Form189
                     Me.ComboBox2.Items.Add(data_row1("taa02"))
                 End If
             Next
-            If uc172 = "عرض الكل" Or uc172 = "" Then
+            If uc172 = "عرض الكل" Or uc172 = "1" Or uc172 = "" Then
                 Me.ComboBox2.Text = "عرض الكل"
                 Me.ComboBox2.Enabled = True
             Else

@@ -176,6 +176,7 @@
         'RadioButton3
         '
         Me.RadioButton3.Location = New System.Drawing.Point(592, 33)
+        Me.RadioButton3.Checked = True
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 4
@@ -725,7 +726,7 @@
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 40
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'TextBox1
         '
