@@ -101,11 +101,11 @@ Partial Public Class Form215
                 mmd = DateTimePicker1.Text.ToString()
                 taqw = DateTimePicker2.Text.ToString()
 
-                ' When the third character of strtdate is "/", the picker text is read as
+                ' When the third character of mmd is "/", the picker text is read as
                 ' day-first dd/MM/yyyy and rebuilt as yyyy/MM/dd, the same layout the first branch
                 ' produces. The fixed substring positions need two-digit day and month and a
                 ' four-digit year.
-                If strtdate.Substring(2, 1).ToString() = "/" Then
+                If mmd.Substring(2, 1).ToString() = "/" Then
                     Dim jj1 As String
                     Dim mm1, ss1 As String
                     jj1 = mmd.Substring(0, 2).ToString()

@@ -71,10 +71,10 @@ Partial Public Class Form227
             ElseIf bas84 = "6" Or bas84 = "0" Then
                 hamza41 = DateTimePicker1.Text.ToString
                 ttt = DateTimePicker2.Text.ToString
-                ' When strtdate has "/" at index 2, the picker text is read as dd/MM/yyyy and
+                ' When hamza41 has "/" at index 2, the picker text is read as dd/MM/yyyy and
                 ' rebuilt as yyyy/MM/dd. Text shorter than 10 characters makes Substring throw,
                 ' which the Catch below reports.
-                If strtdate.Substring(2, 1).ToString = "/" Then
+                If hamza41.Substring(2, 1).ToString = "/" Then
                     Dim tarikh41 As String = hamza41.Substring(0, 2).ToString
                     Dim mon41 As String = hamza41.Substring(3, 2).ToString
                     Dim year41 As String = hamza41.Substring(6, 4).ToString
