@@ -197,6 +197,7 @@ Public Class Form46
                 a_in = a_in + data_row.Item("a_in")
                 a_out = a_out + data_row.Item("a_out")
             Next
+            l1 = a_out
 
             strSQL = "select * from " & mcom
             data_adapter = New System.Data.SqlClient.SqlDataAdapter(strSQL, CSUD)
@@ -213,11 +214,6 @@ Public Class Form46
 
 
 
-                If a_in = 0 Then
-                    l1 = a_in - a_out
-                Else
-                    l1 = a_out
-                End If
                 If l1 <> 0 Then
                     mm = mm + 1
                     If ll3 <> 0 Then
