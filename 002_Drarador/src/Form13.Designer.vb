@@ -68,42 +68,42 @@ Partial Class Form13
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "مركز فرعي جديد"
         '
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = "حفظ"
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "جديد"
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = "إغلاق"
         '
         'ProgressBar1
         '
@@ -269,7 +269,7 @@ Partial Class Form13
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 23
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "إيقاف مركز الكلفة"
         '
         'Label30
         '
@@ -315,7 +315,7 @@ Partial Class Form13
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 29
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "بحث"
         '
         'Label15
         '
@@ -323,7 +323,7 @@ Partial Class Form13
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 30
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "طي الكل"
         '
         'Label61
         '
@@ -331,7 +331,7 @@ Partial Class Form13
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 31
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = "المستوى الثاني"
         '
         'Label24
         '
@@ -339,7 +339,7 @@ Partial Class Form13
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 32
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "المستوى الثالث"
         '
         'Label25
         '
@@ -347,7 +347,7 @@ Partial Class Form13
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 33
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "المستوى الرابع"
         '
         'Label26
         '
@@ -355,7 +355,7 @@ Partial Class Form13
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 34
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "توسيع الكل"
         '
         'Label5
         '
@@ -363,7 +363,7 @@ Partial Class Form13
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 35
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "المراكز الرئيسية"
         '
         'ImageList1
         '

@@ -119,7 +119,7 @@ Partial Class Form39
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(322, 74)
         Me.GroupBox1.TabIndex = 0
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "المواد"
         '
         'DateTimePicker2
         '
@@ -141,7 +141,7 @@ Partial Class Form39
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton10.TabIndex = 2
-        Me.RadioButton10.Text = "RadioButton10"
+        Me.RadioButton10.Text = "كل المواد"
         '
         'RadioButton11
         '
@@ -149,7 +149,7 @@ Partial Class Form39
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton11.TabIndex = 3
-        Me.RadioButton11.Text = "RadioButton11"
+        Me.RadioButton11.Text = "المواد ذات الرصيد فقط"
         '
         'TextBox1
         '
@@ -164,7 +164,7 @@ Partial Class Form39
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 2
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "جرد الكميات"
         '
         'RadioButton2
         '
@@ -172,7 +172,7 @@ Partial Class Form39
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 3
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "جرد بالقيمة"
         '
         'RadioButton12
         '
@@ -180,7 +180,7 @@ Partial Class Form39
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton12.TabIndex = 4
-        Me.RadioButton12.Text = "RadioButton12"
+        Me.RadioButton12.Text = "الأرصدة"
         '
         'ComboBoxEx1
         '
@@ -195,7 +195,7 @@ Partial Class Form39
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 6
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "بحث عن مادة"
         '
         'ListBox9
         '
@@ -218,7 +218,7 @@ Partial Class Form39
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 9
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "المجموعات"
         '
         'ListBox11
         '
@@ -283,7 +283,7 @@ Partial Class Form39
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 18
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "المادة"
         '
         'Label13
         '
@@ -331,7 +331,7 @@ Partial Class Form39
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 24
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "الإجمالي"
         '
         'Label19
         '
@@ -339,7 +339,7 @@ Partial Class Form39
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 25
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "القيمة"
         '
         'Label25
         '
@@ -355,7 +355,7 @@ Partial Class Form39
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 27
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'TextBox4
         '
@@ -378,7 +378,7 @@ Partial Class Form39
         Me.RadioButton14.Name = "RadioButton14"
         Me.RadioButton14.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton14.TabIndex = 30
-        Me.RadioButton14.Text = "RadioButton14"
+        Me.RadioButton14.Text = "بدون تفصيل"
         '
         'CheckBox2
         '
@@ -386,7 +386,7 @@ Partial Class Form39
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 31
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "الكميات حسب المستودعات"
         '
         'CheckBox1
         '
@@ -394,7 +394,7 @@ Partial Class Form39
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 32
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إظهار الكمية بالوحدات"
         '
         'Label7
         '
@@ -410,7 +410,7 @@ Partial Class Form39
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 34
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "الكمية"
         '
         'Label31
         '
@@ -426,7 +426,7 @@ Partial Class Form39
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 36
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "الوحدة"
         '
         'GroupBox2
         '
@@ -441,7 +441,7 @@ Partial Class Form39
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(594, 74)
         Me.GroupBox2.TabIndex = 37
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = "السعر"
         '
         'RadioButton3
         '
@@ -449,7 +449,7 @@ Partial Class Form39
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 0
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "التكلفة"
         '
         'RadioButton4
         '
@@ -457,7 +457,7 @@ Partial Class Form39
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 1
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "الجملة"
         '
         'RadioButton5
         '
@@ -465,7 +465,7 @@ Partial Class Form39
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 2
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "1/2 الجملة"
         '
         'RadioButton6
         '
@@ -473,7 +473,7 @@ Partial Class Form39
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 3
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "الموزع"
         '
         'RadioButton7
         '
@@ -481,7 +481,7 @@ Partial Class Form39
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 4
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "التصدير"
         '
         'RadioButton8
         '
@@ -489,7 +489,7 @@ Partial Class Form39
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 5
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "المفرق"
         '
         'RadioButton9
         '
@@ -497,7 +497,7 @@ Partial Class Form39
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 6
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = "المستهلك"
         '
         'PictureBox1
         '
@@ -512,7 +512,7 @@ Partial Class Form39
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 39
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "القيمة"
         '
         'CheckBox3
         '
@@ -520,7 +520,7 @@ Partial Class Form39
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 40
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "إظهار عمود الرصيد الإجمالي"
         '
         'Button4
         '
@@ -528,7 +528,7 @@ Partial Class Form39
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 41
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "فاتورة إدخال بالزيادة"
         '
         'Label29
         '
@@ -536,7 +536,7 @@ Partial Class Form39
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 42
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "الزيادة"
         '
         'DataGrid1
         '
@@ -562,7 +562,7 @@ Partial Class Form39
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "إظهار حركة المادة"
         '
         'Button3
         '
@@ -570,7 +570,7 @@ Partial Class Form39
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 45
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "فاتورة إخراج بالنقص"
         '
         'Label20
         '
@@ -578,7 +578,7 @@ Partial Class Form39
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 46
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "النقص"
         '
         'Label21
         '
@@ -586,7 +586,7 @@ Partial Class Form39
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 47
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "إخفاء القائمة"
         '
         'Label23
         '
@@ -594,7 +594,7 @@ Partial Class Form39
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 48
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إخفاء القائمة"
         '
         'Label28
         '
@@ -602,7 +602,7 @@ Partial Class Form39
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 49
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "الحسابات"
         '
         'Panel1
         '
@@ -619,7 +619,7 @@ Partial Class Form39
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton13.TabIndex = 0
-        Me.RadioButton13.Text = "RadioButton13"
+        Me.RadioButton13.Text = "حسب الوحدات"
         '
         'RadioButton15
         '
@@ -627,7 +627,7 @@ Partial Class Form39
         Me.RadioButton15.Name = "RadioButton15"
         Me.RadioButton15.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton15.TabIndex = 1
-        Me.RadioButton15.Text = "RadioButton15"
+        Me.RadioButton15.Text = "حسب المستودعات"
         '
         'Form39
         '

@@ -75,27 +75,28 @@ Partial Class Form43
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'CheckedListBox1
         '
         Me.CheckedListBox1.Location = New System.Drawing.Point(8, 33)
         Me.CheckedListBox1.Name = "CheckedListBox1"
+        Me.CheckedListBox1.Items.AddRange(New Object() {"سعر الجملة", "سعر 1/2 الجملة", "سعر الموزع", "سعر التصدير", "سعر المفرق", "سعر المستهلك"})
         Me.CheckedListBox1.Size = New System.Drawing.Size(200, 95)
         Me.CheckedListBox1.TabIndex = 1
         '
@@ -130,7 +131,7 @@ Partial Class Form43
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 5
-        Me.CheckBox8.Text = "CheckBox8"
+        Me.CheckBox8.Text = "إظهار الكمية"
         '
         'CheckBox1
         '
@@ -138,7 +139,7 @@ Partial Class Form43
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 6
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "تحديد الكل"
         '
         'TextBox5
         '
@@ -197,57 +198,57 @@ Partial Class Form43
         '
         'Column54
         '
-        Me.Column54.HeaderText = "Column54"
+        Me.Column54.HeaderText = "رقم المادة"
         Me.Column54.Name = "Column54"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = "اسم المادة"
         Me.Column30.Name = "Column30"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "الكمية"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "الوحدة"
         Me.Column2.Name = "Column2"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "سعر المستهلك"
         Me.Column9.Name = "Column9"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "سعر المفرق"
         Me.Column8.Name = "Column8"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "سعر التصدير"
         Me.Column7.Name = "Column7"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "سعر الموزع"
         Me.Column6.Name = "Column6"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "سعر 1/2 الجملة"
         Me.Column5.Name = "Column5"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "سعر الجملة"
         Me.Column4.Name = "Column4"
         '
         'Column53
         '
-        Me.Column53.HeaderText = "Column53"
+        Me.Column53.HeaderText = "تحديد"
         Me.Column53.Name = "Column53"
         '
         'PictureBox1
@@ -263,7 +264,7 @@ Partial Class Form43
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 15
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "كل المجموعات"
         '
         'Label7
         '
@@ -271,7 +272,7 @@ Partial Class Form43
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 16
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "كل المواد"
         '
         'RadioButton2
         '
@@ -279,7 +280,7 @@ Partial Class Form43
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 17
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "كل المواد"
         '
         'RadioButton1
         '
@@ -287,7 +288,7 @@ Partial Class Form43
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 18
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "المواد المتوفرة فقط"
         '
         'ProgressBar1
         '
@@ -302,7 +303,7 @@ Partial Class Form43
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 20
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "بحث"
         '
         'Label40
         '
@@ -310,7 +311,7 @@ Partial Class Form43
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 21
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إلغاء التحديد"
         '
         'Form43
         '
