@@ -318,7 +318,7 @@ Partial Class Form113
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 6
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "حسب الرمز"
         '
         'TextBox5
         '
@@ -380,63 +380,63 @@ Partial Class Form113
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripDropDownButton1
         '
         Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem9, Me.ToolStripMenuItem05, Me.ToolStripMenuItem2})
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
-        Me.ToolStripDropDownButton1.Text = "ToolStripDropDownButton1"
+        Me.ToolStripDropDownButton1.Text = "أدوات"
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "تحديث شجرة الحسابات"
         '
         'ToolStripMenuItem05
         '
         Me.ToolStripMenuItem05.Name = "ToolStripMenuItem05"
-        Me.ToolStripMenuItem05.Text = "ToolStripMenuItem05"
+        Me.ToolStripMenuItem05.Text = "دفتر الأستاذ للحساب"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "نقل حساب"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "استيراد الحسابات"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "مجموعات الحسابات"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'Label2
         '
@@ -444,7 +444,7 @@ Partial Class Form113
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 15
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "إخفاء القائمة"
         '
         'TextBox21
         '
@@ -459,7 +459,7 @@ Partial Class Form113
         Me.Label166.Name = "Label166"
         Me.Label166.Size = New System.Drawing.Size(120, 20)
         Me.Label166.TabIndex = 17
-        Me.Label166.Text = "Label166"
+        Me.Label166.Text = "بحث"
         '
         'GroupBox6
         '
@@ -468,7 +468,7 @@ Partial Class Form113
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox6.TabIndex = 18
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = "حذف حسابات"
         Me.GroupBox6.Visible = False
         '
         'Button3
@@ -477,7 +477,7 @@ Partial Class Form113
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 0
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "إغلاق"
         '
         'TextBox29
         '
@@ -492,7 +492,7 @@ Partial Class Form113
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 20
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "حذف الحساب"
         '
         'Button1
         '
@@ -500,7 +500,7 @@ Partial Class Form113
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 21
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "حذف حسابات"
         '
         'Label31
         '
@@ -508,7 +508,7 @@ Partial Class Form113
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 22
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "الحساب"
         '
         'Panel4
         '
@@ -534,7 +534,7 @@ Partial Class Form113
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 1
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "إغلاق"
         '
         'ListView1
         '
@@ -548,27 +548,27 @@ Partial Class Form113
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = "رقم الحساب"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = "اسم الحساب"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = "الرصيد"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = "رمز الحساب"
         Me.ColumnHeader5.Width = 100
         '
         'Button4
@@ -577,7 +577,7 @@ Partial Class Form113
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 25
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "حذف المحدد"
         '
         'TextBox31
         '
@@ -600,7 +600,7 @@ Partial Class Form113
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 28
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "رمز الحساب"
         '
         'Button6
         '
@@ -608,7 +608,7 @@ Partial Class Form113
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 29
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "بحث"
         '
         'ProgressBar2
         '
@@ -623,7 +623,7 @@ Partial Class Form113
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 31
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "الحساب"
         '
         'Button7
         '
@@ -631,7 +631,7 @@ Partial Class Form113
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 32
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "نقل"
         '
         'Label39
         '
@@ -639,7 +639,7 @@ Partial Class Form113
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 33
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "إلى الحساب"
         '
         'ComboBox5
         '
@@ -661,7 +661,7 @@ Partial Class Form113
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 36
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "الحساب الرئيسي الجديد"
         '
         'TextBox3
         '
@@ -725,7 +725,7 @@ Partial Class Form113
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 45
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "حساب عام"
         '
         'RadioButton8
         '
@@ -733,7 +733,7 @@ Partial Class Form113
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 46
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "حساب عميل أو مورد"
         '
         'RadioButton7
         '
@@ -741,7 +741,7 @@ Partial Class Form113
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 47
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "حساب رئيسي"
         '
         'DataGridView1
         '
@@ -755,137 +755,137 @@ Partial Class Form113
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = "نوع السند"
         Me.Column19.Name = "Column19"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "رقم السند"
         Me.Column12.Name = "Column12"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "الفرع"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "العملة"
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "نوع الفاتورة"
         Me.Column7.Name = "Column7"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "البيان"
         Me.Column1.Name = "Column1"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "المبلغ"
         Me.Column4.Name = "Column4"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "الرصيد"
         Me.Column11.Name = "Column11"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'ContextMenuStrip2
@@ -897,32 +897,32 @@ Partial Class Form113
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "إظهار السند"
         '
         'ToolStripMenuItem102
         '
         Me.ToolStripMenuItem102.Name = "ToolStripMenuItem102"
-        Me.ToolStripMenuItem102.Text = "ToolStripMenuItem102"
+        Me.ToolStripMenuItem102.Text = "حفظ"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "تعديل"
         '
         'ToolStripMenuItem101
         '
         Me.ToolStripMenuItem101.Name = "ToolStripMenuItem101"
-        Me.ToolStripMenuItem101.Text = "ToolStripMenuItem101"
+        Me.ToolStripMenuItem101.Text = "جديد"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "إغلاق"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "إضافة حساب فرعي"
         '
         'TabControl1
         '
@@ -942,7 +942,7 @@ Partial Class Form113
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(0, 0)
         Me.TabPage2.TabIndex = 0
-        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Text = "بطاقة الحساب"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'TabPage3
@@ -952,7 +952,7 @@ Partial Class Form113
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage3.Size = New System.Drawing.Size(0, 0)
         Me.TabPage3.TabIndex = 1
-        Me.TabPage3.Text = "TabPage3"
+        Me.TabPage3.Text = "العنوان"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'TabPage6
@@ -962,7 +962,7 @@ Partial Class Form113
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage6.Size = New System.Drawing.Size(0, 0)
         Me.TabPage6.TabIndex = 2
-        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Text = "حركة الحساب"
         Me.TabPage6.UseVisualStyleBackColor = True
         '
         'TabPage7
@@ -972,7 +972,7 @@ Partial Class Form113
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Size = New System.Drawing.Size(0, 0)
         Me.TabPage7.TabIndex = 3
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = "إعدادات"
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'ComboBox1
@@ -989,7 +989,7 @@ Partial Class Form113
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 51
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "تاريخ البداية"
         '
         'DateTimePicker1
         '
@@ -1004,7 +1004,7 @@ Partial Class Form113
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 53
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "التاريخ"
         '
         'Label35
         '
@@ -1020,7 +1020,7 @@ Partial Class Form113
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 55
-        Me.Label122.Text = "Label122"
+        Me.Label122.Text = "حد الائتمان"
         '
         'TextBox27
         '
@@ -1035,7 +1035,7 @@ Partial Class Form113
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 57
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "الجوال"
         '
         'Label105
         '
@@ -1043,7 +1043,7 @@ Partial Class Form113
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
         Me.Label105.TabIndex = 58
-        Me.Label105.Text = "Label105"
+        Me.Label105.Text = "جوال 2"
         '
         'Label104
         '
@@ -1051,7 +1051,7 @@ Partial Class Form113
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 59
-        Me.Label104.Text = "Label104"
+        Me.Label104.Text = "جوال 3"
         '
         'Label99
         '
@@ -1059,7 +1059,7 @@ Partial Class Form113
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
         Me.Label99.TabIndex = 60
-        Me.Label99.Text = "Label99"
+        Me.Label99.Text = "الهاتف"
         '
         'TextBox15
         '
@@ -1095,7 +1095,7 @@ Partial Class Form113
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 65
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "الموظف المسؤول"
         '
         'TextBox8
         '
@@ -1110,7 +1110,7 @@ Partial Class Form113
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 67
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "المدير"
         '
         'TextBox7
         '
@@ -1125,7 +1125,7 @@ Partial Class Form113
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 69
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "المسؤول"
         '
         'TextBox6
         '
@@ -1140,7 +1140,7 @@ Partial Class Form113
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 71
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "المنشأة"
         '
         'GroupBox1
         '
@@ -1151,7 +1151,7 @@ Partial Class Form113
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(302, 74)
         Me.GroupBox1.TabIndex = 72
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "طبيعة الحساب"
         '
         'RadioButton5
         '
@@ -1159,7 +1159,7 @@ Partial Class Form113
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 0
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "مدين"
         '
         'RadioButton4
         '
@@ -1167,7 +1167,7 @@ Partial Class Form113
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 1
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "دائن"
         '
         'RadioButton3
         '
@@ -1175,7 +1175,7 @@ Partial Class Form113
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "مدين ودائن"
         '
         'TextBox12
         '
@@ -1197,7 +1197,7 @@ Partial Class Form113
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 75
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "هاتف 3"
         '
         'TextBox11
         '
@@ -1212,7 +1212,7 @@ Partial Class Form113
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 77
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "هاتف 1"
         '
         'TextBox9
         '
@@ -1227,7 +1227,7 @@ Partial Class Form113
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 79
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "هاتف 2"
         '
         'Label14
         '
@@ -1235,7 +1235,7 @@ Partial Class Form113
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 80
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "إخفاء القائمة"
         '
         'GroupBox2
         '
@@ -1243,7 +1243,7 @@ Partial Class Form113
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 81
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = "معلومات إضافية"
         '
         'Label18
         '
@@ -1251,7 +1251,7 @@ Partial Class Form113
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 82
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "مدة السداد"
         '
         'Label17
         '
@@ -1259,7 +1259,7 @@ Partial Class Form113
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 83
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "أيام"
         '
         'TextBox26
         '
@@ -1305,7 +1305,7 @@ Partial Class Form113
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 89
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "حساب موقوف"
         '
         'Panel3
         '
@@ -1320,7 +1320,7 @@ Partial Class Form113
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 91
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "طي الكل"
         '
         'Label61
         '
@@ -1328,7 +1328,7 @@ Partial Class Form113
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 92
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = "المستوى الثاني"
         '
         'Label24
         '
@@ -1336,7 +1336,7 @@ Partial Class Form113
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 93
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "المستوى الثالث"
         '
         'Label25
         '
@@ -1344,7 +1344,7 @@ Partial Class Form113
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 94
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "المستوى الرابع"
         '
         'Label26
         '
@@ -1352,7 +1352,7 @@ Partial Class Form113
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 95
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "توسيع أو طي الكل"
         '
         'Label5
         '
@@ -1360,7 +1360,7 @@ Partial Class Form113
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 96
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "الحسابات الرئيسية"
         '
         'Label4
         '
@@ -1368,7 +1368,7 @@ Partial Class Form113
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 97
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -1376,7 +1376,7 @@ Partial Class Form113
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 98
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'Label1
         '
@@ -1384,7 +1384,7 @@ Partial Class Form113
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 99
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "إخفاء القائمة"
         '
         'Label28
         '
@@ -1392,7 +1392,7 @@ Partial Class Form113
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 100
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "مسح"
         '
         'ListBox12
         '
@@ -1423,7 +1423,7 @@ Partial Class Form113
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 0
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "ميزانية"
         '
         'CheckBox4
         '
@@ -1431,7 +1431,7 @@ Partial Class Form113
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 1
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "أرباح وخسائر"
         '
         'CheckBox5
         '
@@ -1439,7 +1439,7 @@ Partial Class Form113
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 2
-        Me.CheckBox5.Text = "CheckBox5"
+        Me.CheckBox5.Text = "متاجرة"
         '
         'Panel5
         '
@@ -1454,7 +1454,7 @@ Partial Class Form113
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 104
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "حسب الاسم"
         '
         'ListBox3
         '

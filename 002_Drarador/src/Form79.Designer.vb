@@ -129,22 +129,22 @@
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ الأسعار"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'DataGridView1
         '
@@ -158,132 +158,132 @@
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رقم المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "السعر الوسطي"
         Me.Column3.Name = "Column3"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "أدنى سعر بيع"
         Me.Column13.Name = "Column13"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "سعر الجملة"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "سعر 1/2 الجملة"
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "سعر الموزع"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "سعر التصدير"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "سعر المفرق"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "سعر المستهلك"
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "نسبة الخصم"
         Me.Column11.Name = "Column11"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "ملاحظات"
         Me.Column12.Name = "Column12"
         '
         'TextBox1
@@ -299,7 +299,7 @@
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 3
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "كل المواد"
         '
         'ListBox2
         '
@@ -322,7 +322,7 @@
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 6
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "كل المجموعات"
         '
         'Label1
         '
@@ -330,7 +330,7 @@
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 7
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "المادة"
         '
         'Label23
         '
@@ -338,7 +338,7 @@
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 8
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "المجموعة"
         '
         'RadioButton1
         '
@@ -346,7 +346,7 @@
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 9
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "الوحدة الأولى"
         '
         'RadioButton2
         '
@@ -354,7 +354,7 @@
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 10
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "الوحدة الثانية"
         '
         'RadioButton3
         '
@@ -362,7 +362,7 @@
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 11
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "الوحدة الثالثة"
         '
         'GroupBox1
         '
@@ -372,7 +372,7 @@
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(302, 48)
         Me.GroupBox1.TabIndex = 12
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "التقريب"
         '
         'RadioButton6
         '
@@ -380,7 +380,7 @@
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 0
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "منزلتان عشريتان"
         '
         'RadioButton5
         '
@@ -388,7 +388,7 @@
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 1
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "عدد صحيح"
         '
         'RadioButton4
         '
@@ -396,7 +396,7 @@
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 13
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "كل الوحدات"
         '
         'TextBox3
         '
@@ -411,7 +411,7 @@
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 15
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "بحث برقم المادة"
         '
         'Label10
         '
@@ -419,7 +419,7 @@
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 16
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "النسبة %"
         '
         'Label13
         '
@@ -427,7 +427,7 @@
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 17
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "احتساب من"
         '
         'Label14
         '
@@ -450,17 +450,17 @@
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = "رقم"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = "الاسم"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = "الوصف"
         Me.ColumnHeader5.Width = 100
         '
         'ListView1
@@ -476,17 +476,17 @@
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = "رقم المادة"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = "اسم المادة"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = "الوصف"
         Me.ColumnHeader6.Width = 100
         '
         'ProgressBar1
@@ -502,7 +502,7 @@
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 22
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "تطبيق على"
         '
         'TextBox4
         '
@@ -525,7 +525,7 @@
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 25
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "فئة السعر"
         '
         'Label3
         '
@@ -533,7 +533,7 @@
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 26
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "الوحدة"
         '
         'ComboBox6
         '
@@ -549,7 +549,7 @@
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 28
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "السعر"
         '
         'ComboBox2
         '
@@ -565,7 +565,7 @@
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 30
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "النسبة"
         '
         'Label8
         '
@@ -573,7 +573,7 @@
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 31
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'TabControl1
         '
@@ -599,7 +599,7 @@
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = "تحليل الأرباح"
         '
         'TabControlPanel1
         '
@@ -613,7 +613,7 @@
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "تعديل الأسعار"
         '
         'DataGridView2
         '
@@ -627,117 +627,117 @@
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = "رقم المادة"
         Me.Column20.Name = "Column20"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = "اسم المادة"
         Me.Column21.Name = "Column21"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = "الوحدة"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = "السعر الوسطي"
         Me.Column23.Name = "Column23"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = "السعر"
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "نسبة الخصم"
         Me.Column17.Name = "Column17"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = "قيمة الخصم"
         Me.Column19.Name = "Column19"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الصافي بعد الخصم"
         Me.Column18.Name = "Column18"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = "الربح"
         Me.Column24.Name = "Column24"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = "نسبة الربح %"
         Me.Column25.Name = "Column25"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = "الضريبة"
         Me.Column14.Name = "Column14"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الصافي مع الضريبة"
         Me.Column15.Name = "Column15"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'CheckedListBox1

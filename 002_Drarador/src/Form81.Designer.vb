@@ -210,7 +210,7 @@ Partial Class Form81
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 1
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "رمز الحساب"
         '
         'ToolStrip1
         '
@@ -223,22 +223,22 @@ Partial Class Form81
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "تحديث"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'Label14
         '
@@ -246,7 +246,7 @@ Partial Class Form81
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 3
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "اسم المرخص"
         '
         'RadioButton12
         '
@@ -254,7 +254,7 @@ Partial Class Form81
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton12.TabIndex = 4
-        Me.RadioButton12.Text = "RadioButton12"
+        Me.RadioButton12.Text = "تفعيل بالرمز"
         '
         'Label6
         '
@@ -270,7 +270,7 @@ Partial Class Form81
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 6
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "رمز الجهاز"
         '
         'RadioButton11
         '
@@ -278,7 +278,7 @@ Partial Class Form81
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton11.TabIndex = 7
-        Me.RadioButton11.Text = "RadioButton11"
+        Me.RadioButton11.Text = "ترخيص على الجهاز"
         '
         'TextBox2
         '
@@ -307,7 +307,7 @@ Partial Class Form81
         Me.RadioButton14.Name = "RadioButton14"
         Me.RadioButton14.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton14.TabIndex = 11
-        Me.RadioButton14.Text = "RadioButton14"
+        Me.RadioButton14.Text = "ترخيص الشبكة"
         '
         'Label8
         '
@@ -323,7 +323,7 @@ Partial Class Form81
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 13
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "رقم الجهاز"
         '
         'RadioButton13
         '
@@ -331,7 +331,7 @@ Partial Class Form81
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton13.TabIndex = 14
-        Me.RadioButton13.Text = "RadioButton13"
+        Me.RadioButton13.Text = "ترخيص باسم المنشأة"
         '
         'RadioButton15
         '
@@ -339,7 +339,7 @@ Partial Class Form81
         Me.RadioButton15.Name = "RadioButton15"
         Me.RadioButton15.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton15.TabIndex = 15
-        Me.RadioButton15.Text = "RadioButton15"
+        Me.RadioButton15.Text = "ترخيص على القرص"
         '
         'Panel2
         '
@@ -358,7 +358,7 @@ Partial Class Form81
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "هذا الجهاز هو السيرفر"
         '
         'RadioButton2
         '
@@ -366,7 +366,7 @@ Partial Class Form81
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "سيرفر على الشبكة"
         '
         'RadioButton4
         '
@@ -374,7 +374,7 @@ Partial Class Form81
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 2
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "سيرفر سحابي"
         '
         'RadioButton3
         '
@@ -382,7 +382,7 @@ Partial Class Form81
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 3
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "سيرفر عبر الانترنت"
         '
         'RadioButton9
         '
@@ -390,7 +390,7 @@ Partial Class Form81
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 17
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = "بدون"
         '
         'Label21
         '
@@ -398,7 +398,7 @@ Partial Class Form81
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 18
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "رمز القرص"
         '
         'Label5
         '
@@ -406,7 +406,7 @@ Partial Class Form81
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 19
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "عبر الانترنت"
         '
         'Label4
         '
@@ -414,7 +414,7 @@ Partial Class Form81
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 20
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "هذا الجهاز"
         '
         'Label15
         '
@@ -422,7 +422,7 @@ Partial Class Form81
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 21
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "اسم الجهاز"
         '
         'Panel1
         '
@@ -442,7 +442,7 @@ Partial Class Form81
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 0
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "اتصال مباشر"
         '
         'RadioButton8
         '
@@ -450,7 +450,7 @@ Partial Class Form81
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 1
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "اتصال عبر الشبكة"
         '
         'RadioButton10
         '
@@ -458,7 +458,7 @@ Partial Class Form81
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton10.TabIndex = 2
-        Me.RadioButton10.Text = "RadioButton10"
+        Me.RadioButton10.Text = "السيرفر الثالث"
         '
         'RadioButton5
         '
@@ -466,7 +466,7 @@ Partial Class Form81
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 3
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "السيرفر الأول"
         '
         'RadioButton6
         '
@@ -474,7 +474,7 @@ Partial Class Form81
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 4
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "السيرفر الثاني"
         '
         'Label16
         '
@@ -490,7 +490,7 @@ Partial Class Form81
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 24
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "اسم السيرفر"
         '
         'Label2
         '
@@ -514,7 +514,7 @@ Partial Class Form81
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 27
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "تاريخ الصلاحية"
         '
         'ListView1
         '
@@ -531,7 +531,7 @@ Partial Class Form81
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 29
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بحث عن أجهزة الشبكة"
         '
         'ComboBox1
         '
@@ -546,7 +546,7 @@ Partial Class Form81
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 31
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اختيار الجهاز"
         '
         'Label3
         '
@@ -554,7 +554,7 @@ Partial Class Form81
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 32
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "هذا الجهاز سيرفر للشبكة"
         '
         'Label9
         '
@@ -604,7 +604,7 @@ Partial Class Form81
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "الاتصال بالسيرفر"
         '
         'TabControlPanel2
         '
@@ -618,7 +618,7 @@ Partial Class Form81
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = "طلب ترخيص"
         '
         'ComboBox3
         '
@@ -641,7 +641,7 @@ Partial Class Form81
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 39
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "البريد الالكتروني"
         '
         'TextBox10
         '
@@ -663,7 +663,7 @@ Partial Class Form81
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 42
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "مفتاح الدولة"
         '
         'TextBox8
         '
@@ -678,7 +678,7 @@ Partial Class Form81
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 44
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "رقم الجوال"
         '
         'Label24
         '
@@ -686,7 +686,7 @@ Partial Class Form81
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 45
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "اسم العميل"
         '
         'Label23
         '
@@ -694,7 +694,7 @@ Partial Class Form81
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 46
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "اسم العميل"
         '
         'TextBox5
         '
@@ -709,7 +709,7 @@ Partial Class Form81
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 48
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "اسم المنشأة التجاري"
         '
         'TextBox4
         '
@@ -724,7 +724,7 @@ Partial Class Form81
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 50
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "البلد"
         '
         'Label13
         '
@@ -732,7 +732,7 @@ Partial Class Form81
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 51
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "المدينة"
         '
         'Label20
         '
@@ -740,7 +740,7 @@ Partial Class Form81
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 52
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "نوع الترخيص"
         '
         'Label33
         '
@@ -748,7 +748,7 @@ Partial Class Form81
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 53
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "طريقة الترخيص"
         '
         'Label30
         '
@@ -756,7 +756,7 @@ Partial Class Form81
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 54
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "عدد المستخدمين"
         '
         'Label32
         '
@@ -764,7 +764,7 @@ Partial Class Form81
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 55
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "عدد نقاط البيع"
         '
         'Label28
         '
@@ -772,7 +772,7 @@ Partial Class Form81
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 56
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "ملاحظات"
         '
         'Label29
         '
@@ -780,7 +780,7 @@ Partial Class Form81
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 57
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "بيانات طلب الترخيص"
         '
         'Label34
         '
@@ -788,7 +788,7 @@ Partial Class Form81
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 58
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "الحقول المطلوبة *"
         '
         'ButtonX3
         '
@@ -796,7 +796,7 @@ Partial Class Form81
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX3.TabIndex = 59
-        Me.ButtonX3.Text = "ButtonX3"
+        Me.ButtonX3.Text = "حفظ"
         '
         'Label35
         '
@@ -804,7 +804,7 @@ Partial Class Form81
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 60
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "*"
         '
         'Label38
         '
@@ -812,7 +812,7 @@ Partial Class Form81
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 61
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "*"
         '
         'Label43
         '
@@ -820,7 +820,7 @@ Partial Class Form81
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 62
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "*"
         '
         'Label42
         '
@@ -828,7 +828,7 @@ Partial Class Form81
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 63
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "*"
         '
         'Label41
         '
@@ -836,7 +836,7 @@ Partial Class Form81
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 64
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "*"
         '
         'Label40
         '
@@ -844,7 +844,7 @@ Partial Class Form81
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 65
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "*"
         '
         'Label39
         '
@@ -852,7 +852,7 @@ Partial Class Form81
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 66
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "*"
         '
         'Panel3
         '
@@ -867,7 +867,7 @@ Partial Class Form81
         Me.ButtonX4.Name = "ButtonX4"
         Me.ButtonX4.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX4.TabIndex = 68
-        Me.ButtonX4.Text = "ButtonX4"
+        Me.ButtonX4.Text = "إلغاء"
         '
         'Label44
         '
@@ -883,7 +883,7 @@ Partial Class Form81
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 70
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'ButtonX6
         '
@@ -891,7 +891,7 @@ Partial Class Form81
         Me.ButtonX6.Name = "ButtonX6"
         Me.ButtonX6.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX6.TabIndex = 71
-        Me.ButtonX6.Text = "ButtonX6"
+        Me.ButtonX6.Text = "إرسال طلب الترخيص"
         '
         'DateTimePicker1
         '
@@ -914,7 +914,7 @@ Partial Class Form81
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 74
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "نوع الترخيص"
         '
         'ComboBox5
         '
@@ -930,7 +930,7 @@ Partial Class Form81
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 76
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "طريقة الترخيص"
         '
         'Label51
         '
@@ -938,7 +938,7 @@ Partial Class Form81
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 77
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "*"
         '
         'Label50
         '
@@ -946,7 +946,7 @@ Partial Class Form81
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 78
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = "*"
         '
         'Label49
         '
@@ -954,7 +954,7 @@ Partial Class Form81
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 79
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "*"
         '
         'ComboBox7
         '
@@ -969,7 +969,7 @@ Partial Class Form81
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 81
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "عدد المستخدمين"
         '
         'Label47
         '
@@ -977,7 +977,7 @@ Partial Class Form81
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 82
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "عدد الأجهزة"
         '
         'TextBox6
         '
@@ -999,7 +999,7 @@ Partial Class Form81
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 85
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'ImageList1
         '
