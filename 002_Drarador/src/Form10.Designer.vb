@@ -218,7 +218,7 @@ Partial Class Form10
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 3
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "الإقرار الثاني"
         '
         'Label15
         '
@@ -226,7 +226,7 @@ Partial Class Form10
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 4
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'DateTimePicker5
         '
@@ -248,7 +248,7 @@ Partial Class Form10
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 7
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "تطبيق نسبة الإقرار الثاني على كل المواد"
         '
         'TextBox9
         '
@@ -263,7 +263,7 @@ Partial Class Form10
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 9
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "نسبة الضريبة %"
         '
         'DateTimePicker7
         '
@@ -285,7 +285,7 @@ Partial Class Form10
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 12
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "تطبيق نسبة الإقرار الثالث على كل المواد"
         '
         'TextBox10
         '
@@ -300,7 +300,7 @@ Partial Class Form10
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 14
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "الإقرار الثالث"
         '
         'DateTimePicker9
         '
@@ -322,7 +322,7 @@ Partial Class Form10
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 17
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "تطبيق نسبة الإقرار الرابع على كل المواد"
         '
         'TextBox11
         '
@@ -344,7 +344,7 @@ Partial Class Form10
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 20
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "الإقرار الرابع"
         '
         'Panel3
         '
@@ -361,7 +361,7 @@ Partial Class Form10
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "السعر حسب الوحدة الأولى"
         '
         'RadioButton2
         '
@@ -369,7 +369,7 @@ Partial Class Form10
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "السعر حسب كل وحدة"
         '
         'RadioButton7
         '
@@ -377,7 +377,7 @@ Partial Class Form10
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 22
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "الخيار الثاني"
         '
         'RadioButton8
         '
@@ -385,7 +385,7 @@ Partial Class Form10
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 23
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "الخيار الأول"
         '
         'TextBox13
         '
@@ -400,7 +400,7 @@ Partial Class Form10
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 25
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label21
         '
@@ -408,7 +408,7 @@ Partial Class Form10
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 26
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "عرض الحسابات"
         '
         'CheckBox11
         '
@@ -416,7 +416,7 @@ Partial Class Form10
         Me.CheckBox11.Name = "CheckBox11"
         Me.CheckBox11.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox11.TabIndex = 27
-        Me.CheckBox11.Text = "CheckBox11"
+        Me.CheckBox11.Text = "نموذج فاتورة المبيعات الثالث"
         '
         'TextBox14
         '
@@ -431,7 +431,7 @@ Partial Class Form10
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 29
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'ListBox3
         '
@@ -447,7 +447,7 @@ Partial Class Form10
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 31
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "حساب ضريبة التبغ"
         '
         'TextBox15
         '
@@ -469,7 +469,7 @@ Partial Class Form10
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 34
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'TextBox17
         '
@@ -484,7 +484,7 @@ Partial Class Form10
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 36
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label27
         '
@@ -492,7 +492,7 @@ Partial Class Form10
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 37
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "عرض الحسابات"
         '
         'ListBox5
         '
@@ -508,7 +508,7 @@ Partial Class Form10
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 39
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Button5
         '
@@ -516,7 +516,7 @@ Partial Class Form10
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 40
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تعديل الكل"
         '
         'Label33
         '
@@ -524,7 +524,7 @@ Partial Class Form10
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 41
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'TextBox20
         '
@@ -539,7 +539,7 @@ Partial Class Form10
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 43
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'TextBox19
         '
@@ -554,7 +554,7 @@ Partial Class Form10
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 45
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'TextBox18
         '
@@ -569,7 +569,7 @@ Partial Class Form10
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 47
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label34
         '
@@ -577,7 +577,7 @@ Partial Class Form10
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 48
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'TextBox21
         '
@@ -601,7 +601,7 @@ Partial Class Form10
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 0
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = "استثناء فواتير الاستيراد من المبيعات"
         '
         'RadioButton10
         '
@@ -609,7 +609,7 @@ Partial Class Form10
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton10.TabIndex = 1
-        Me.RadioButton10.Text = "RadioButton10"
+        Me.RadioButton10.Text = "كل الفواتير"
         '
         'TextBox22
         '
@@ -624,7 +624,7 @@ Partial Class Form10
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 52
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label37
         '
@@ -632,7 +632,7 @@ Partial Class Form10
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 53
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'ListBox6
         '
@@ -648,7 +648,7 @@ Partial Class Form10
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 55
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "تفعيل العملات"
         '
         'CheckBox2
         '
@@ -656,7 +656,7 @@ Partial Class Form10
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 56
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "التحقق من الصلاحية"
         '
         'TextBox1
         '
@@ -678,7 +678,7 @@ Partial Class Form10
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 59
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "تفعيل الوحدات المتعددة"
         '
         'CheckBox3
         '
@@ -686,7 +686,7 @@ Partial Class Form10
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 60
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "إغلاق الملف أمام المستخدمين"
         '
         'CheckBox5
         '
@@ -694,7 +694,7 @@ Partial Class Form10
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 61
-        Me.CheckBox5.Text = "CheckBox5"
+        Me.CheckBox5.Text = "طباعة اسم البرنامج بدل اسم المنشأة"
         '
         'CheckBox6
         '
@@ -702,7 +702,7 @@ Partial Class Form10
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 62
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = "السماح بتكرار اسم المادة"
         '
         'ToolStrip1
         '
@@ -715,17 +715,17 @@ Partial Class Form10
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ComboBox3
         '
@@ -747,7 +747,7 @@ Partial Class Form10
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox7.TabIndex = 66
-        Me.CheckBox7.Text = "CheckBox7"
+        Me.CheckBox7.Text = "تنسيق الأرقام"
         '
         'TextBox3
         '
@@ -790,7 +790,7 @@ Partial Class Form10
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 72
-        Me.CheckBox8.Text = "CheckBox8"
+        Me.CheckBox8.Text = "تفعيل ضريبة القيمة المضافة"
         '
         'CheckBox9
         '
@@ -798,7 +798,7 @@ Partial Class Form10
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox9.TabIndex = 73
-        Me.CheckBox9.Text = "CheckBox9"
+        Me.CheckBox9.Text = ""
         '
         'DateTimePicker2
         '
@@ -813,7 +813,7 @@ Partial Class Form10
         Me.CheckBox10.Name = "CheckBox10"
         Me.CheckBox10.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox10.TabIndex = 75
-        Me.CheckBox10.Text = "CheckBox10"
+        Me.CheckBox10.Text = "تفعيل ضريبة التبغ"
         '
         'TextBox7
         '
@@ -849,7 +849,7 @@ Partial Class Form10
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 80
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "تطبيق نسبة الإقرار الأول على كل المواد"
         '
         'Label5
         '
@@ -857,7 +857,7 @@ Partial Class Form10
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 81
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "عرض الحسابات"
         '
         'Label10
         '
@@ -865,7 +865,7 @@ Partial Class Form10
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 82
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "عرض الحسابات"
         '
         'Label11
         '
@@ -873,7 +873,7 @@ Partial Class Form10
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 83
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "عرض الحسابات"
         '
         'Panel5
         '
@@ -890,7 +890,7 @@ Partial Class Form10
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 0
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "منع تعديل فرع الفاتورة"
         '
         'RadioButton3
         '
@@ -898,7 +898,7 @@ Partial Class Form10
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 1
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "السماح بتعديل فرع الفاتورة"
         '
         'Panel6
         '
@@ -915,7 +915,7 @@ Partial Class Form10
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 0
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "الأسعار لا تشمل الضريبة"
         '
         'RadioButton6
         '
@@ -923,7 +923,7 @@ Partial Class Form10
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 1
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "الأسعار تشمل الضريبة"
         '
         'Form10
         '

@@ -274,7 +274,7 @@ Partial Class Form144
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 22
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "تاريخ نهاية العقد"
         '
         'Label1
         '
@@ -282,7 +282,7 @@ Partial Class Form144
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 23
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'ToolStrip1
         '
@@ -295,22 +295,22 @@ Partial Class Form144
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "بحث"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStrip2
         '
@@ -328,47 +328,47 @@ Partial Class Form144
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "بحث"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "إغلاق"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "افتراضيات العقد"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'DateTimePicker2
         '
@@ -383,7 +383,7 @@ Partial Class Form144
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 27
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "تاريخ بداية العقد"
         '
         'Label27
         '
@@ -399,7 +399,7 @@ Partial Class Form144
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 29
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Label29
         '
@@ -407,7 +407,7 @@ Partial Class Form144
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 30
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'TextBox19
         '
@@ -429,7 +429,7 @@ Partial Class Form144
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 33
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'DateTimePicker3
         '
@@ -444,7 +444,7 @@ Partial Class Form144
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 35
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label30
         '
@@ -452,7 +452,7 @@ Partial Class Form144
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 36
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'DataGridView2
         '
@@ -466,12 +466,12 @@ Partial Class Form144
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "رقم"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "البند"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'Label31
@@ -480,7 +480,7 @@ Partial Class Form144
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 38
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "شروط العقد"
         '
         'DataGridView1
         '
@@ -494,12 +494,12 @@ Partial Class Form144
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رقم"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "البند"
         Me.Column2.Name = "Column2"
         '
         'Label83
@@ -508,7 +508,7 @@ Partial Class Form144
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 40
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = ""
         '
         'CheckBox2
         '
@@ -516,7 +516,7 @@ Partial Class Form144
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 41
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تجديد تلقائي"
         '
         'CheckBox1
         '
@@ -524,7 +524,7 @@ Partial Class Form144
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 42
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "تنبيه قبل الانتهاء"
         '
         'Label46
         '
@@ -532,7 +532,7 @@ Partial Class Form144
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 43
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'TextBox20
         '
@@ -547,7 +547,7 @@ Partial Class Form144
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 45
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -555,7 +555,7 @@ Partial Class Form144
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 46
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'ComboBox4
         '
@@ -571,7 +571,7 @@ Partial Class Form144
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 48
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "نوع العقار"
         '
         'Label35
         '
@@ -579,7 +579,7 @@ Partial Class Form144
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 49
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label36
         '
@@ -587,7 +587,7 @@ Partial Class Form144
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 50
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'TextBox24
         '
@@ -623,7 +623,7 @@ Partial Class Form144
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox23.TabIndex = 55
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -632,7 +632,7 @@ Partial Class Form144
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 56
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = ""
         '
         'Button51
         '
@@ -640,7 +640,7 @@ Partial Class Form144
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 57
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -648,7 +648,7 @@ Partial Class Form144
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 58
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -656,7 +656,7 @@ Partial Class Form144
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 59
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -664,7 +664,7 @@ Partial Class Form144
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 60
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -672,7 +672,7 @@ Partial Class Form144
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 61
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = "رقم العقار"
         '
         'ComboBox9
         '
@@ -687,7 +687,7 @@ Partial Class Form144
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 63
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'PictureBox1
         '

@@ -84,7 +84,7 @@ Partial Class Form149
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 0
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label1
         '
@@ -92,7 +92,7 @@ Partial Class Form149
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 1
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'Label27
         '
@@ -113,17 +113,17 @@ Partial Class Form149
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStrip2
         '
@@ -141,47 +141,47 @@ Partial Class Form149
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "بحث"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "إغلاق"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "افتراضيات عقد البيع"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ComboBox2
         '
@@ -265,12 +265,12 @@ Partial Class Form149
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "رقم"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "البند"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridView1
@@ -285,12 +285,12 @@ Partial Class Form149
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = "رقم"
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = "البند"
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'ComboBox5
@@ -341,7 +341,7 @@ Partial Class Form149
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 23
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label186
         '
@@ -349,7 +349,7 @@ Partial Class Form149
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 24
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label218
         '
@@ -357,7 +357,7 @@ Partial Class Form149
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 25
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Button51
         '
@@ -365,7 +365,7 @@ Partial Class Form149
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 26
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Button52
         '
@@ -373,7 +373,7 @@ Partial Class Form149
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 27
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = ""
         '
         'GroupBox23
         '
@@ -381,7 +381,7 @@ Partial Class Form149
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox23.TabIndex = 28
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Label24
@@ -398,7 +398,7 @@ Partial Class Form149
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 30
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Form149
         '

@@ -104,7 +104,7 @@ Partial Class Form151
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripTextBox1
         '
@@ -114,12 +114,12 @@ Partial Class Form151
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "اتصال جديد"
         '
         'ToolStrip1
         '
@@ -132,27 +132,27 @@ Partial Class Form151
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'DateTimePicker1
         '
@@ -212,22 +212,22 @@ Partial Class Form151
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = "المنشأة"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = "المتصل"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = "رقم الاتصال"
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = "التاريخ"
         Me.ColumnHeader8.Width = 100
         '
         'TextBox2
@@ -273,7 +273,7 @@ Partial Class Form151
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 14
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "نوع الطلب"
         '
         'PanelEx1
         '
@@ -360,7 +360,7 @@ Partial Class Form151
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 6
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label29
         '
@@ -376,7 +376,7 @@ Partial Class Form151
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 8
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label34
         '
@@ -392,7 +392,7 @@ Partial Class Form151
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 10
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Label32
         '
@@ -416,7 +416,7 @@ Partial Class Form151
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 13
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label43
         '
@@ -432,7 +432,7 @@ Partial Class Form151
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 15
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Label39
         '
@@ -440,7 +440,7 @@ Partial Class Form151
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 16
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -472,7 +472,7 @@ Partial Class Form151
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 20
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Label49
         '
@@ -480,7 +480,7 @@ Partial Class Form151
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 21
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label47
         '
@@ -488,7 +488,7 @@ Partial Class Form151
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 22
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label50
         '
@@ -504,7 +504,7 @@ Partial Class Form151
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 16
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'TextBox5
         '
@@ -519,7 +519,7 @@ Partial Class Form151
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 18
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إرسال رسالة نصية"
         '
         'ComboBox4
         '
@@ -535,7 +535,7 @@ Partial Class Form151
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 20
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Label35
         '
@@ -551,7 +551,7 @@ Partial Class Form151
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 22
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label37
         '

@@ -232,168 +232,168 @@ Partial Public Class Form152
         '
         Me.BubbleBarTab4.Buttons.AddRange(New DevComponents.DotNetBar.BubbleButton() {Me.BubbleButton3, Me.BubbleButton4, Me.BubbleButton5, Me.BubbleButton6})
         Me.BubbleBarTab4.Name = "BubbleBarTab4"
-        Me.BubbleBarTab4.Text = "BubbleBarTab4"
+        Me.BubbleBarTab4.Text = "الدعم الفني"
         '
         'BubbleButton3
         '
         Me.BubbleButton3.Name = "BubbleButton3"
-        Me.BubbleButton3.Text = "BubbleButton3"
+        Me.BubbleButton3.Text = "عقد صيانة"
         Me.BubbleButton3.TooltipText = "BubbleButton3"
         '
         'BubbleButton4
         '
         Me.BubbleButton4.Name = "BubbleButton4"
-        Me.BubbleButton4.Text = "BubbleButton4"
+        Me.BubbleButton4.Text = "تقرير دعم فني"
         Me.BubbleButton4.TooltipText = "BubbleButton4"
         '
         'BubbleButton5
         '
         Me.BubbleButton5.Name = "BubbleButton5"
-        Me.BubbleButton5.Text = "BubbleButton5"
+        Me.BubbleButton5.Text = "اتصال دعم فني"
         Me.BubbleButton5.TooltipText = "BubbleButton5"
         '
         'BubbleButton6
         '
         Me.BubbleButton6.Name = "BubbleButton6"
-        Me.BubbleButton6.Text = "BubbleButton6"
+        Me.BubbleButton6.Text = ""
         Me.BubbleButton6.TooltipText = "BubbleButton6"
         '
         'BubbleBarTab1
         '
         Me.BubbleBarTab1.Buttons.AddRange(New DevComponents.DotNetBar.BubbleButton() {Me.BubbleButton1, Me.BubbleButton2, Me.BubbleButton7, Me.BubbleButton8, Me.BubbleButton9, Me.BubbleButton10, Me.BubbleButton11, Me.BubbleButton12, Me.BubbleButton13, Me.BubbleButton15, Me.BubbleButton16, Me.BubbleButton18, Me.BubbleButton20, Me.BubbleButton21, Me.BubbleButton23, Me.BubbleButton22})
         Me.BubbleBarTab1.Name = "BubbleBarTab1"
-        Me.BubbleBarTab1.Text = "BubbleBarTab1"
+        Me.BubbleBarTab1.Text = "التقارير"
         '
         'BubbleButton1
         '
         Me.BubbleButton1.Name = "BubbleButton1"
-        Me.BubbleButton1.Text = "BubbleButton1"
+        Me.BubbleButton1.Text = "بطاقات عقود الصيانة"
         Me.BubbleButton1.TooltipText = "BubbleButton1"
         '
         'BubbleButton2
         '
         Me.BubbleButton2.Name = "BubbleButton2"
-        Me.BubbleButton2.Text = "BubbleButton2"
+        Me.BubbleButton2.Text = "تقرير الاتصالات المعلقة"
         Me.BubbleButton2.TooltipText = "BubbleButton2"
         '
         'BubbleButton7
         '
         Me.BubbleButton7.Name = "BubbleButton7"
-        Me.BubbleButton7.Text = "BubbleButton7"
+        Me.BubbleButton7.Text = "تقرير حركة قسم الدعم الفني"
         Me.BubbleButton7.TooltipText = "BubbleButton7"
         '
         'BubbleButton8
         '
         Me.BubbleButton8.Name = "BubbleButton8"
-        Me.BubbleButton8.Text = "BubbleButton8"
+        Me.BubbleButton8.Text = "سجل التقارير للاتصال"
         Me.BubbleButton8.TooltipText = "BubbleButton8"
         '
         'BubbleButton9
         '
         Me.BubbleButton9.Name = "BubbleButton9"
-        Me.BubbleButton9.Text = "BubbleButton9"
+        Me.BubbleButton9.Text = ""
         Me.BubbleButton9.TooltipText = "BubbleButton9"
         '
         'BubbleButton10
         '
         Me.BubbleButton10.Name = "BubbleButton10"
-        Me.BubbleButton10.Text = "BubbleButton10"
+        Me.BubbleButton10.Text = ""
         Me.BubbleButton10.TooltipText = "BubbleButton10"
         '
         'BubbleButton11
         '
         Me.BubbleButton11.Name = "BubbleButton11"
-        Me.BubbleButton11.Text = "BubbleButton11"
+        Me.BubbleButton11.Text = ""
         Me.BubbleButton11.TooltipText = "BubbleButton11"
         '
         'BubbleButton12
         '
         Me.BubbleButton12.Name = "BubbleButton12"
-        Me.BubbleButton12.Text = "BubbleButton12"
+        Me.BubbleButton12.Text = ""
         Me.BubbleButton12.TooltipText = "BubbleButton12"
         '
         'BubbleButton13
         '
         Me.BubbleButton13.Name = "BubbleButton13"
-        Me.BubbleButton13.Text = "BubbleButton13"
+        Me.BubbleButton13.Text = "تقارير الدعم الفني"
         Me.BubbleButton13.TooltipText = "BubbleButton13"
         '
         'BubbleButton15
         '
         Me.BubbleButton15.Name = "BubbleButton15"
-        Me.BubbleButton15.Text = "BubbleButton15"
+        Me.BubbleButton15.Text = ""
         Me.BubbleButton15.TooltipText = "BubbleButton15"
         '
         'BubbleButton16
         '
         Me.BubbleButton16.Name = "BubbleButton16"
-        Me.BubbleButton16.Text = "BubbleButton16"
+        Me.BubbleButton16.Text = ""
         Me.BubbleButton16.TooltipText = "BubbleButton16"
         '
         'BubbleButton18
         '
         Me.BubbleButton18.Name = "BubbleButton18"
-        Me.BubbleButton18.Text = "BubbleButton18"
+        Me.BubbleButton18.Text = ""
         Me.BubbleButton18.TooltipText = "BubbleButton18"
         '
         'BubbleButton20
         '
         Me.BubbleButton20.Name = "BubbleButton20"
-        Me.BubbleButton20.Text = "BubbleButton20"
+        Me.BubbleButton20.Text = ""
         Me.BubbleButton20.TooltipText = "BubbleButton20"
         '
         'BubbleButton21
         '
         Me.BubbleButton21.Name = "BubbleButton21"
-        Me.BubbleButton21.Text = "BubbleButton21"
+        Me.BubbleButton21.Text = "بطاقات عقود الصيانة"
         Me.BubbleButton21.TooltipText = "BubbleButton21"
         '
         'BubbleButton23
         '
         Me.BubbleButton23.Name = "BubbleButton23"
-        Me.BubbleButton23.Text = "BubbleButton23"
+        Me.BubbleButton23.Text = "بطاقات عقود الصيانة"
         Me.BubbleButton23.TooltipText = "BubbleButton23"
         '
         'BubbleButton22
         '
         Me.BubbleButton22.Name = "BubbleButton22"
-        Me.BubbleButton22.Text = "BubbleButton22"
+        Me.BubbleButton22.Text = "دليل العناوين"
         Me.BubbleButton22.TooltipText = "BubbleButton22"
         '
         'BubbleBarTab2
         '
         Me.BubbleBarTab2.Buttons.AddRange(New DevComponents.DotNetBar.BubbleButton() {Me.BubbleButton25, Me.BubbleButton26, Me.BubbleButton27, Me.BubbleButton24, Me.BubbleButton14})
         Me.BubbleBarTab2.Name = "BubbleBarTab2"
-        Me.BubbleBarTab2.Text = "BubbleBarTab2"
+        Me.BubbleBarTab2.Text = "الإدارة"
         '
         'BubbleButton25
         '
         Me.BubbleButton25.Name = "BubbleButton25"
-        Me.BubbleButton25.Text = "BubbleButton25"
+        Me.BubbleButton25.Text = "سلة الطلبات"
         Me.BubbleButton25.TooltipText = "BubbleButton25"
         '
         'BubbleButton26
         '
         Me.BubbleButton26.Name = "BubbleButton26"
-        Me.BubbleButton26.Text = "BubbleButton26"
+        Me.BubbleButton26.Text = "سجل دخول العملاء"
         Me.BubbleButton26.TooltipText = "BubbleButton26"
         '
         'BubbleButton27
         '
         Me.BubbleButton27.Name = "BubbleButton27"
-        Me.BubbleButton27.Text = "BubbleButton27"
+        Me.BubbleButton27.Text = "سجل دخول العملاء القديم"
         Me.BubbleButton27.TooltipText = "BubbleButton27"
         '
         'BubbleButton24
         '
         Me.BubbleButton24.Name = "BubbleButton24"
-        Me.BubbleButton24.Text = "BubbleButton24"
+        Me.BubbleButton24.Text = ""
         Me.BubbleButton24.TooltipText = "BubbleButton24"
         '
         'BubbleButton14
         '
         Me.BubbleButton14.Name = "BubbleButton14"
-        Me.BubbleButton14.Text = "BubbleButton14"
+        Me.BubbleButton14.Text = "سجل نشاط المستخدمين"
         Me.BubbleButton14.TooltipText = "BubbleButton14"
         '
         'ExpandablePanel1
@@ -476,7 +476,7 @@ Partial Public Class Form152
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 11
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'ComboBoxEx1
         '
@@ -497,17 +497,17 @@ Partial Public Class Form152
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = "رقم الاتصال"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = "المنشأة"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = "أيام الانتظار"
         Me.ColumnHeader4.Width = 100
         '
         'ListView2
@@ -522,17 +522,17 @@ Partial Public Class Form152
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = "رقم الاتصال"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = "المنشأة"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = "أيام الانتظار"
         Me.ColumnHeader6.Width = 100
         '
         'ListView3
@@ -547,17 +547,17 @@ Partial Public Class Form152
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = "رقم الاتصال"
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = "المنشأة"
         Me.ColumnHeader8.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = "أيام الانتظار"
         Me.ColumnHeader9.Width = 100
         '
         'ListView5
@@ -572,17 +572,17 @@ Partial Public Class Form152
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "ColumnHeader13"
+        Me.ColumnHeader13.Text = "رقم الاتصال"
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = "المنشأة"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = "أيام الانتظار"
         Me.ColumnHeader15.Width = 100
         '
         'ListView4
@@ -597,17 +597,17 @@ Partial Public Class Form152
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = "رقم الاتصال"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "ColumnHeader11"
+        Me.ColumnHeader11.Text = "المنشأة"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "ColumnHeader12"
+        Me.ColumnHeader12.Text = "أيام الانتظار"
         Me.ColumnHeader12.Width = 100
         '
         'ListView6
@@ -622,47 +622,47 @@ Partial Public Class Form152
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = "رقم الاتصال"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = "المنشأة"
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = "أيام الانتظار"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader24
         '
-        Me.ColumnHeader24.Text = "ColumnHeader24"
+        Me.ColumnHeader24.Text = ""
         Me.ColumnHeader24.Width = 100
         '
         'Label4
@@ -687,7 +687,7 @@ Partial Public Class Form152
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 21
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label3
         '
@@ -703,7 +703,7 @@ Partial Public Class Form152
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 23
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "عرض"
         '
         'ContextMenuStrip1
         '
@@ -714,12 +714,12 @@ Partial Public Class Form152
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "عرض سجل التقارير للاتصال"
         '
         'ToolStripMenuItem55
         '
         Me.ToolStripMenuItem55.Name = "ToolStripMenuItem55"
-        Me.ToolStripMenuItem55.Text = "ToolStripMenuItem55"
+        Me.ToolStripMenuItem55.Text = "تقرير دعم فني"
         '
         'Label6
         '
@@ -727,7 +727,7 @@ Partial Public Class Form152
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 24
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label8
         '
@@ -735,7 +735,7 @@ Partial Public Class Form152
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 25
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'ListView7
         '
@@ -750,27 +750,27 @@ Partial Public Class Form152
         '
         'ColumnHeader26
         '
-        Me.ColumnHeader26.Text = "ColumnHeader26"
+        Me.ColumnHeader26.Text = "المتصل"
         Me.ColumnHeader26.Width = 100
         '
         'ColumnHeader27
         '
-        Me.ColumnHeader27.Text = "ColumnHeader27"
+        Me.ColumnHeader27.Text = "رقم الاتصال"
         Me.ColumnHeader27.Width = 100
         '
         'ColumnHeader28
         '
-        Me.ColumnHeader28.Text = "ColumnHeader28"
+        Me.ColumnHeader28.Text = "التاريخ"
         Me.ColumnHeader28.Width = 100
         '
         'ColumnHeader25
         '
-        Me.ColumnHeader25.Text = "ColumnHeader25"
+        Me.ColumnHeader25.Text = "الفني"
         Me.ColumnHeader25.Width = 100
         '
         'ColumnHeader29
         '
-        Me.ColumnHeader29.Text = "ColumnHeader29"
+        Me.ColumnHeader29.Text = "الحالة"
         Me.ColumnHeader29.Width = 100
         '
         'ComboBoxEx2
@@ -783,19 +783,19 @@ Partial Public Class Form152
         '
         'ComboItem1
         '
-        Me.ComboItem1.Text = "ComboItem1"
+        Me.ComboItem1.Text = "عرض الكل"
         '
         'ComboItem2
         '
-        Me.ComboItem2.Text = "ComboItem2"
+        Me.ComboItem2.Text = "طلب دعم فني"
         '
         'ComboItem3
         '
-        Me.ComboItem3.Text = "ComboItem3"
+        Me.ComboItem3.Text = "طلب تدريب"
         '
         'ComboItem4
         '
-        Me.ComboItem4.Text = "ComboItem4"
+        Me.ComboItem4.Text = "طلب تركيب"
         '
         'Label9
         '
@@ -803,7 +803,7 @@ Partial Public Class Form152
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 28
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Timer1
         '

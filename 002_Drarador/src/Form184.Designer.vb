@@ -231,7 +231,7 @@ Partial Class Form184
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "يسار"
         '
         'Button10
         '
@@ -239,7 +239,7 @@ Partial Class Form184
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 1
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "وسط"
         '
         'Button11
         '
@@ -247,7 +247,7 @@ Partial Class Form184
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 2
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "يمين"
         '
         'Button12
         '
@@ -255,7 +255,7 @@ Partial Class Form184
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 3
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "تسطير"
         '
         'Button13
         '
@@ -263,7 +263,7 @@ Partial Class Form184
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 4
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "مائل"
         '
         'Button14
         '
@@ -271,7 +271,7 @@ Partial Class Form184
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 5
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "عريض"
         '
         'Label7
         '
@@ -295,7 +295,7 @@ Partial Class Form184
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 8
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "تطبيق الخط"
         '
         'TextBox9
         '
@@ -331,7 +331,7 @@ Partial Class Form184
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 13
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "يسار"
         '
         'Button17
         '
@@ -339,7 +339,7 @@ Partial Class Form184
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 14
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "وسط"
         '
         'Button18
         '
@@ -347,7 +347,7 @@ Partial Class Form184
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 15
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "يمين"
         '
         'Button19
         '
@@ -355,7 +355,7 @@ Partial Class Form184
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 16
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "تسطير"
         '
         'Button20
         '
@@ -363,7 +363,7 @@ Partial Class Form184
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 17
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "مائل"
         '
         'Button21
         '
@@ -371,7 +371,7 @@ Partial Class Form184
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 18
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "عريض"
         '
         'Label12
         '
@@ -395,7 +395,7 @@ Partial Class Form184
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 21
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "تطبيق الخط"
         '
         'TextBox13
         '
@@ -431,7 +431,7 @@ Partial Class Form184
         Me.Button23.Name = "Button23"
         Me.Button23.Size = New System.Drawing.Size(100, 26)
         Me.Button23.TabIndex = 26
-        Me.Button23.Text = "Button23"
+        Me.Button23.Text = "يسار"
         '
         'Button24
         '
@@ -439,7 +439,7 @@ Partial Class Form184
         Me.Button24.Name = "Button24"
         Me.Button24.Size = New System.Drawing.Size(100, 26)
         Me.Button24.TabIndex = 27
-        Me.Button24.Text = "Button24"
+        Me.Button24.Text = "وسط"
         '
         'Button25
         '
@@ -447,7 +447,7 @@ Partial Class Form184
         Me.Button25.Name = "Button25"
         Me.Button25.Size = New System.Drawing.Size(100, 26)
         Me.Button25.TabIndex = 28
-        Me.Button25.Text = "Button25"
+        Me.Button25.Text = "يمين"
         '
         'Button26
         '
@@ -455,7 +455,7 @@ Partial Class Form184
         Me.Button26.Name = "Button26"
         Me.Button26.Size = New System.Drawing.Size(100, 26)
         Me.Button26.TabIndex = 29
-        Me.Button26.Text = "Button26"
+        Me.Button26.Text = "تسطير"
         '
         'Button27
         '
@@ -463,7 +463,7 @@ Partial Class Form184
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(100, 26)
         Me.Button27.TabIndex = 30
-        Me.Button27.Text = "Button27"
+        Me.Button27.Text = "مائل"
         '
         'Button28
         '
@@ -471,7 +471,7 @@ Partial Class Form184
         Me.Button28.Name = "Button28"
         Me.Button28.Size = New System.Drawing.Size(100, 26)
         Me.Button28.TabIndex = 31
-        Me.Button28.Text = "Button28"
+        Me.Button28.Text = "عريض"
         '
         'Label14
         '
@@ -495,7 +495,7 @@ Partial Class Form184
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New System.Drawing.Size(100, 26)
         Me.Button29.TabIndex = 34
-        Me.Button29.Text = "Button29"
+        Me.Button29.Text = "تطبيق الخط"
         '
         'TextBox17
         '
@@ -531,7 +531,7 @@ Partial Class Form184
         Me.Button30.Name = "Button30"
         Me.Button30.Size = New System.Drawing.Size(100, 26)
         Me.Button30.TabIndex = 39
-        Me.Button30.Text = "Button30"
+        Me.Button30.Text = "يسار"
         '
         'Button31
         '
@@ -539,7 +539,7 @@ Partial Class Form184
         Me.Button31.Name = "Button31"
         Me.Button31.Size = New System.Drawing.Size(100, 26)
         Me.Button31.TabIndex = 40
-        Me.Button31.Text = "Button31"
+        Me.Button31.Text = "وسط"
         '
         'Button32
         '
@@ -547,7 +547,7 @@ Partial Class Form184
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(100, 26)
         Me.Button32.TabIndex = 41
-        Me.Button32.Text = "Button32"
+        Me.Button32.Text = "يمين"
         '
         'Button33
         '
@@ -555,7 +555,7 @@ Partial Class Form184
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(100, 26)
         Me.Button33.TabIndex = 42
-        Me.Button33.Text = "Button33"
+        Me.Button33.Text = "تسطير"
         '
         'Button34
         '
@@ -563,7 +563,7 @@ Partial Class Form184
         Me.Button34.Name = "Button34"
         Me.Button34.Size = New System.Drawing.Size(100, 26)
         Me.Button34.TabIndex = 43
-        Me.Button34.Text = "Button34"
+        Me.Button34.Text = "مائل"
         '
         'Button35
         '
@@ -571,7 +571,7 @@ Partial Class Form184
         Me.Button35.Name = "Button35"
         Me.Button35.Size = New System.Drawing.Size(100, 26)
         Me.Button35.TabIndex = 44
-        Me.Button35.Text = "Button35"
+        Me.Button35.Text = "عريض"
         '
         'Label16
         '
@@ -595,7 +595,7 @@ Partial Class Form184
         Me.Button36.Name = "Button36"
         Me.Button36.Size = New System.Drawing.Size(100, 26)
         Me.Button36.TabIndex = 47
-        Me.Button36.Text = "Button36"
+        Me.Button36.Text = "تطبيق الخط"
         '
         'TextBox21
         '
@@ -631,7 +631,7 @@ Partial Class Form184
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 52
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label19
         '
@@ -639,7 +639,7 @@ Partial Class Form184
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 53
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label20
         '
@@ -647,7 +647,7 @@ Partial Class Form184
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 54
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label21
         '
@@ -655,7 +655,7 @@ Partial Class Form184
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 55
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label22
         '
@@ -663,7 +663,7 @@ Partial Class Form184
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 56
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label23
         '
@@ -671,7 +671,7 @@ Partial Class Form184
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 57
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'Label24
         '
@@ -679,7 +679,7 @@ Partial Class Form184
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 58
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Button37
         '
@@ -687,7 +687,7 @@ Partial Class Form184
         Me.Button37.Name = "Button37"
         Me.Button37.Size = New System.Drawing.Size(100, 26)
         Me.Button37.TabIndex = 59
-        Me.Button37.Text = "Button37"
+        Me.Button37.Text = "يسار"
         '
         'ToolStrip2
         '
@@ -700,17 +700,17 @@ Partial Class Form184
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripTextBox1
         '
@@ -720,27 +720,27 @@ Partial Class Form184
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStrip1
         '
@@ -753,27 +753,27 @@ Partial Class Form184
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'Label144
         '
@@ -781,7 +781,7 @@ Partial Class Form184
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(120, 20)
         Me.Label144.TabIndex = 62
-        Me.Label144.Text = "Label144"
+        Me.Label144.Text = "مسح الطابعة"
         '
         'Button408
         '
@@ -789,7 +789,7 @@ Partial Class Form184
         Me.Button408.Name = "Button408"
         Me.Button408.Size = New System.Drawing.Size(100, 26)
         Me.Button408.TabIndex = 63
-        Me.Button408.Text = "Button408"
+        Me.Button408.Text = "اختيار الطابعة"
         '
         'Label139
         '
@@ -797,7 +797,7 @@ Partial Class Form184
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
         Me.Label139.TabIndex = 64
-        Me.Label139.Text = "Label139"
+        Me.Label139.Text = "الطابعة"
         '
         'Label138
         '
@@ -813,7 +813,7 @@ Partial Class Form184
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 66
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "يسار"
         '
         'Button101
         '
@@ -821,7 +821,7 @@ Partial Class Form184
         Me.Button101.Name = "Button101"
         Me.Button101.Size = New System.Drawing.Size(100, 26)
         Me.Button101.TabIndex = 67
-        Me.Button101.Text = "Button101"
+        Me.Button101.Text = "وسط"
         '
         'Button102
         '
@@ -829,7 +829,7 @@ Partial Class Form184
         Me.Button102.Name = "Button102"
         Me.Button102.Size = New System.Drawing.Size(100, 26)
         Me.Button102.TabIndex = 68
-        Me.Button102.Text = "Button102"
+        Me.Button102.Text = "يمين"
         '
         'Label3
         '
@@ -837,7 +837,7 @@ Partial Class Form184
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 69
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'CheckBox1
         '
@@ -845,7 +845,7 @@ Partial Class Form184
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 70
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "النموذج الافتراضي"
         '
         'Button103
         '
@@ -853,7 +853,7 @@ Partial Class Form184
         Me.Button103.Name = "Button103"
         Me.Button103.Size = New System.Drawing.Size(100, 26)
         Me.Button103.TabIndex = 71
-        Me.Button103.Text = "Button103"
+        Me.Button103.Text = "تسطير"
         '
         'Button104
         '
@@ -861,7 +861,7 @@ Partial Class Form184
         Me.Button104.Name = "Button104"
         Me.Button104.Size = New System.Drawing.Size(100, 26)
         Me.Button104.TabIndex = 72
-        Me.Button104.Text = "Button104"
+        Me.Button104.Text = "مائل"
         '
         'Button105
         '
@@ -869,7 +869,7 @@ Partial Class Form184
         Me.Button105.Name = "Button105"
         Me.Button105.Size = New System.Drawing.Size(100, 26)
         Me.Button105.TabIndex = 73
-        Me.Button105.Text = "Button105"
+        Me.Button105.Text = "عريض"
         '
         'Label4
         '
@@ -893,7 +893,7 @@ Partial Class Form184
         Me.Button106.Name = "Button106"
         Me.Button106.Size = New System.Drawing.Size(100, 26)
         Me.Button106.TabIndex = 76
-        Me.Button106.Text = "Button106"
+        Me.Button106.Text = "تطبيق الخط"
         '
         'ComboBox1
         '
@@ -908,7 +908,7 @@ Partial Class Form184
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 78
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox2
         '
@@ -944,7 +944,7 @@ Partial Class Form184
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 83
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label9
         '
@@ -952,7 +952,7 @@ Partial Class Form184
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 84
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label10
         '
@@ -960,7 +960,7 @@ Partial Class Form184
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 85
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label47
         '
@@ -968,7 +968,7 @@ Partial Class Form184
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 86
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label48
         '
@@ -976,7 +976,7 @@ Partial Class Form184
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 87
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Label49
         '
@@ -984,7 +984,7 @@ Partial Class Form184
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 88
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label50
         '
@@ -992,7 +992,7 @@ Partial Class Form184
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 89
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Button1
         '
@@ -1000,7 +1000,7 @@ Partial Class Form184
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 90
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "يسار"
         '
         'Button3
         '
@@ -1008,7 +1008,7 @@ Partial Class Form184
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 91
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "وسط"
         '
         'Button4
         '
@@ -1016,7 +1016,7 @@ Partial Class Form184
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 92
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "يمين"
         '
         'Button5
         '
@@ -1024,7 +1024,7 @@ Partial Class Form184
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 93
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تسطير"
         '
         'Button6
         '
@@ -1032,7 +1032,7 @@ Partial Class Form184
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 94
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "مائل"
         '
         'Button7
         '
@@ -1040,7 +1040,7 @@ Partial Class Form184
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 95
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "عريض"
         '
         'Label1
         '
@@ -1064,7 +1064,7 @@ Partial Class Form184
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 98
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "تطبيق الخط"
         '
         'TextBox1
         '
@@ -1100,7 +1100,7 @@ Partial Class Form184
         Me.Button38.Name = "Button38"
         Me.Button38.Size = New System.Drawing.Size(100, 26)
         Me.Button38.TabIndex = 103
-        Me.Button38.Text = "Button38"
+        Me.Button38.Text = "وسط"
         '
         'Button39
         '
@@ -1108,7 +1108,7 @@ Partial Class Form184
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(100, 26)
         Me.Button39.TabIndex = 104
-        Me.Button39.Text = "Button39"
+        Me.Button39.Text = "يمين"
         '
         'Button40
         '
@@ -1116,7 +1116,7 @@ Partial Class Form184
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(100, 26)
         Me.Button40.TabIndex = 105
-        Me.Button40.Text = "Button40"
+        Me.Button40.Text = "تسطير"
         '
         'Button41
         '
@@ -1124,7 +1124,7 @@ Partial Class Form184
         Me.Button41.Name = "Button41"
         Me.Button41.Size = New System.Drawing.Size(100, 26)
         Me.Button41.TabIndex = 106
-        Me.Button41.Text = "Button41"
+        Me.Button41.Text = "مائل"
         '
         'Button42
         '
@@ -1132,7 +1132,7 @@ Partial Class Form184
         Me.Button42.Name = "Button42"
         Me.Button42.Size = New System.Drawing.Size(100, 26)
         Me.Button42.TabIndex = 107
-        Me.Button42.Text = "Button42"
+        Me.Button42.Text = "عريض"
         '
         'Label25
         '
@@ -1156,7 +1156,7 @@ Partial Class Form184
         Me.Button43.Name = "Button43"
         Me.Button43.Size = New System.Drawing.Size(100, 26)
         Me.Button43.TabIndex = 110
-        Me.Button43.Text = "Button43"
+        Me.Button43.Text = "تطبيق الخط"
         '
         'TextBox25
         '
@@ -1192,7 +1192,7 @@ Partial Class Form184
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 115
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Button44
         '
@@ -1200,7 +1200,7 @@ Partial Class Form184
         Me.Button44.Name = "Button44"
         Me.Button44.Size = New System.Drawing.Size(100, 26)
         Me.Button44.TabIndex = 116
-        Me.Button44.Text = "Button44"
+        Me.Button44.Text = "يسار"
         '
         'Button45
         '
@@ -1208,7 +1208,7 @@ Partial Class Form184
         Me.Button45.Name = "Button45"
         Me.Button45.Size = New System.Drawing.Size(100, 26)
         Me.Button45.TabIndex = 117
-        Me.Button45.Text = "Button45"
+        Me.Button45.Text = "وسط"
         '
         'Button46
         '
@@ -1216,7 +1216,7 @@ Partial Class Form184
         Me.Button46.Name = "Button46"
         Me.Button46.Size = New System.Drawing.Size(100, 26)
         Me.Button46.TabIndex = 118
-        Me.Button46.Text = "Button46"
+        Me.Button46.Text = "يمين"
         '
         'Button47
         '
@@ -1224,7 +1224,7 @@ Partial Class Form184
         Me.Button47.Name = "Button47"
         Me.Button47.Size = New System.Drawing.Size(100, 26)
         Me.Button47.TabIndex = 119
-        Me.Button47.Text = "Button47"
+        Me.Button47.Text = "تسطير"
         '
         'Button48
         '
@@ -1232,7 +1232,7 @@ Partial Class Form184
         Me.Button48.Name = "Button48"
         Me.Button48.Size = New System.Drawing.Size(100, 26)
         Me.Button48.TabIndex = 120
-        Me.Button48.Text = "Button48"
+        Me.Button48.Text = "مائل"
         '
         'Button49
         '
@@ -1240,7 +1240,7 @@ Partial Class Form184
         Me.Button49.Name = "Button49"
         Me.Button49.Size = New System.Drawing.Size(100, 26)
         Me.Button49.TabIndex = 121
-        Me.Button49.Text = "Button49"
+        Me.Button49.Text = "عريض"
         '
         'Label28
         '
@@ -1264,7 +1264,7 @@ Partial Class Form184
         Me.Button50.Name = "Button50"
         Me.Button50.Size = New System.Drawing.Size(100, 26)
         Me.Button50.TabIndex = 124
-        Me.Button50.Text = "Button50"
+        Me.Button50.Text = "تطبيق الخط"
         '
         'TextBox29
         '
@@ -1300,7 +1300,7 @@ Partial Class Form184
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 129
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Button51
         '
@@ -1308,7 +1308,7 @@ Partial Class Form184
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 130
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "يسار"
         '
         'Button52
         '
@@ -1316,7 +1316,7 @@ Partial Class Form184
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 131
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "وسط"
         '
         'Button53
         '
@@ -1324,7 +1324,7 @@ Partial Class Form184
         Me.Button53.Name = "Button53"
         Me.Button53.Size = New System.Drawing.Size(100, 26)
         Me.Button53.TabIndex = 132
-        Me.Button53.Text = "Button53"
+        Me.Button53.Text = "يمين"
         '
         'Button54
         '
@@ -1332,7 +1332,7 @@ Partial Class Form184
         Me.Button54.Name = "Button54"
         Me.Button54.Size = New System.Drawing.Size(100, 26)
         Me.Button54.TabIndex = 133
-        Me.Button54.Text = "Button54"
+        Me.Button54.Text = "تسطير"
         '
         'Button55
         '
@@ -1340,7 +1340,7 @@ Partial Class Form184
         Me.Button55.Name = "Button55"
         Me.Button55.Size = New System.Drawing.Size(100, 26)
         Me.Button55.TabIndex = 134
-        Me.Button55.Text = "Button55"
+        Me.Button55.Text = "مائل"
         '
         'Button56
         '
@@ -1348,7 +1348,7 @@ Partial Class Form184
         Me.Button56.Name = "Button56"
         Me.Button56.Size = New System.Drawing.Size(100, 26)
         Me.Button56.TabIndex = 135
-        Me.Button56.Text = "Button56"
+        Me.Button56.Text = "عريض"
         '
         'Label31
         '
@@ -1372,7 +1372,7 @@ Partial Class Form184
         Me.Button57.Name = "Button57"
         Me.Button57.Size = New System.Drawing.Size(100, 26)
         Me.Button57.TabIndex = 138
-        Me.Button57.Text = "Button57"
+        Me.Button57.Text = "تطبيق الخط"
         '
         'TextBox33
         '
@@ -1408,7 +1408,7 @@ Partial Class Form184
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 143
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Button58
         '
@@ -1416,7 +1416,7 @@ Partial Class Form184
         Me.Button58.Name = "Button58"
         Me.Button58.Size = New System.Drawing.Size(100, 26)
         Me.Button58.TabIndex = 144
-        Me.Button58.Text = "Button58"
+        Me.Button58.Text = "يسار"
         '
         'Button59
         '
@@ -1424,7 +1424,7 @@ Partial Class Form184
         Me.Button59.Name = "Button59"
         Me.Button59.Size = New System.Drawing.Size(100, 26)
         Me.Button59.TabIndex = 145
-        Me.Button59.Text = "Button59"
+        Me.Button59.Text = "وسط"
         '
         'Button60
         '
@@ -1432,7 +1432,7 @@ Partial Class Form184
         Me.Button60.Name = "Button60"
         Me.Button60.Size = New System.Drawing.Size(100, 26)
         Me.Button60.TabIndex = 146
-        Me.Button60.Text = "Button60"
+        Me.Button60.Text = "يمين"
         '
         'Button61
         '
@@ -1440,7 +1440,7 @@ Partial Class Form184
         Me.Button61.Name = "Button61"
         Me.Button61.Size = New System.Drawing.Size(100, 26)
         Me.Button61.TabIndex = 147
-        Me.Button61.Text = "Button61"
+        Me.Button61.Text = "تسطير"
         '
         'Button62
         '
@@ -1448,7 +1448,7 @@ Partial Class Form184
         Me.Button62.Name = "Button62"
         Me.Button62.Size = New System.Drawing.Size(100, 26)
         Me.Button62.TabIndex = 148
-        Me.Button62.Text = "Button62"
+        Me.Button62.Text = "مائل"
         '
         'Button63
         '
@@ -1456,7 +1456,7 @@ Partial Class Form184
         Me.Button63.Name = "Button63"
         Me.Button63.Size = New System.Drawing.Size(100, 26)
         Me.Button63.TabIndex = 149
-        Me.Button63.Text = "Button63"
+        Me.Button63.Text = "عريض"
         '
         'Label34
         '
@@ -1480,7 +1480,7 @@ Partial Class Form184
         Me.Button64.Name = "Button64"
         Me.Button64.Size = New System.Drawing.Size(100, 26)
         Me.Button64.TabIndex = 152
-        Me.Button64.Text = "Button64"
+        Me.Button64.Text = "تطبيق الخط"
         '
         'TextBox37
         '
@@ -1516,7 +1516,7 @@ Partial Class Form184
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 157
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'TextBox41
         '
@@ -1531,7 +1531,7 @@ Partial Class Form184
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 159
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'TextBox42
         '
