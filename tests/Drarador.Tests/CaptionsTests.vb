@@ -1,0 +1,83 @@
+Imports System.Reflection
+
+<Collection("program")>
+Public Class CaptionsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' The screens whose captions are written so far (the others still show their controls' names).
+    Private Shared ReadOnly Captioned As String() = {
+        "Form10", "Form13", "Form39", "Form43", "Form79", "Form81", "Form113", "Form144", "Form149", "Form151", "Form152", "Form184", "Form231"}
+
+    ' A screen opened as the screens test opens it shows, on no button, label, box, tool-strip or menu item, tab or
+    ' grid column, the control's own name ("ToolStripButton2", "Label14", "Column4") as its text.
+    <Fact>
+    Public Sub NoScreenShowsItsControlsNames()
+        Dim main = program.MainForm()
+        Dim named As New List(Of String)
+        Using boxes As New MessageBoxes, dialogs As New ModalCloser
+            For Each name In Captioned
+                Dim t = GetType(Form1).Assembly.GetTypes().Single(Function(x) x.Name = name)
+                main.Activate()
+                Application.DoEvents()
+                Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim f = CType(Activator.CreateInstance(t), Form)
+                dialogs.Screen = f
+                f.Show()
+                Application.DoEvents()
+                For Each field In t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                    Dim part = field.GetValue(f)
+                    If part Is Nothing Then Continue For
+                    Dim shown As String = Nothing
+                    If TypeOf part Is DataGridViewColumn Then
+                        shown = CType(part, DataGridViewColumn).HeaderText
+                    ElseIf TypeOf part Is Control OrElse TypeOf part Is ToolStripItem OrElse TypeOf part Is ColumnHeader OrElse
+                        part.GetType().Namespace = "DevComponents.DotNetBar" Then
+                        Dim p = part.GetType().GetProperty("Text", GetType(String))
+                        If p IsNot Nothing Then shown = CStr(p.GetValue(part))
+                    End If
+                    Dim partName = CStr(part.GetType().GetProperty("Name", GetType(String))?.GetValue(part))
+                    If Not String.IsNullOrEmpty(shown) AndAlso shown = partName AndAlso Not TypeOf part Is Form Then
+                        named.Add(name & "." & partName)
+                    End If
+                Next
+                For Each opened In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
+                    opened.Close()
+                    opened.Dispose()
+                Next
+                If Not f.IsDisposed Then f.Dispose()
+            Next
+        End Using
+        Assert.True(named.Count = 0, "texts that are the control's name: " & String.Join(", ", named))
+    End Sub
+
+    ''' <summary>Closes the dialogs that a screen opens modally while it loads (as the screens test does).</summary>
+    Private Class ModalCloser
+        Implements IDisposable
+
+        Public Screen As Form
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, AddressOf Answer
+            timer.Start()
+        End Sub
+
+        Private Sub Answer(sender As Object, e As EventArgs)
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If f.Modal AndAlso f IsNot Screen AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                    f.DialogResult = DialogResult.Cancel
+                    f.Close()
+                End If
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Stop()
+            timer.Dispose()
+        End Sub
+    End Class
+End Class
