@@ -386,7 +386,7 @@ Partial Class Form143
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 0
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -395,7 +395,7 @@ Partial Class Form143
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -403,7 +403,7 @@ Partial Class Form143
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 1
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -411,7 +411,7 @@ Partial Class Form143
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 2
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -419,7 +419,7 @@ Partial Class Form143
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 3
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -427,7 +427,7 @@ Partial Class Form143
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 4
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -435,7 +435,7 @@ Partial Class Form143
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 5
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label41
         '
@@ -451,7 +451,7 @@ Partial Class Form143
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 7
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'CheckBox3
         '
@@ -459,7 +459,7 @@ Partial Class Form143
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 8
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "حفظ طلب شراء"
         '
         'Panel4
         '
@@ -475,7 +475,7 @@ Partial Class Form143
         Me.Label212.Name = "Label212"
         Me.Label212.Size = New System.Drawing.Size(120, 20)
         Me.Label212.TabIndex = 10
-        Me.Label212.Text = "Label212"
+        Me.Label212.Text = ""
         '
         'Label213
         '
@@ -483,7 +483,7 @@ Partial Class Form143
         Me.Label213.Name = "Label213"
         Me.Label213.Size = New System.Drawing.Size(120, 20)
         Me.Label213.TabIndex = 11
-        Me.Label213.Text = "Label213"
+        Me.Label213.Text = ""
         '
         'Label210
         '
@@ -491,7 +491,7 @@ Partial Class Form143
         Me.Label210.Name = "Label210"
         Me.Label210.Size = New System.Drawing.Size(120, 20)
         Me.Label210.TabIndex = 12
-        Me.Label210.Text = "Label210"
+        Me.Label210.Text = ""
         '
         'Label211
         '
@@ -499,7 +499,7 @@ Partial Class Form143
         Me.Label211.Name = "Label211"
         Me.Label211.Size = New System.Drawing.Size(120, 20)
         Me.Label211.TabIndex = 13
-        Me.Label211.Text = "Label211"
+        Me.Label211.Text = ""
         '
         'Label208
         '
@@ -507,7 +507,7 @@ Partial Class Form143
         Me.Label208.Name = "Label208"
         Me.Label208.Size = New System.Drawing.Size(120, 20)
         Me.Label208.TabIndex = 14
-        Me.Label208.Text = "Label208"
+        Me.Label208.Text = ""
         '
         'Label209
         '
@@ -515,7 +515,7 @@ Partial Class Form143
         Me.Label209.Name = "Label209"
         Me.Label209.Size = New System.Drawing.Size(120, 20)
         Me.Label209.TabIndex = 15
-        Me.Label209.Text = "Label209"
+        Me.Label209.Text = ""
         '
         'Label205
         '
@@ -523,7 +523,7 @@ Partial Class Form143
         Me.Label205.Name = "Label205"
         Me.Label205.Size = New System.Drawing.Size(120, 20)
         Me.Label205.TabIndex = 16
-        Me.Label205.Text = "Label205"
+        Me.Label205.Text = ""
         '
         'Label206
         '
@@ -531,7 +531,7 @@ Partial Class Form143
         Me.Label206.Name = "Label206"
         Me.Label206.Size = New System.Drawing.Size(120, 20)
         Me.Label206.TabIndex = 17
-        Me.Label206.Text = "Label206"
+        Me.Label206.Text = ""
         '
         'Label203
         '
@@ -539,7 +539,7 @@ Partial Class Form143
         Me.Label203.Name = "Label203"
         Me.Label203.Size = New System.Drawing.Size(120, 20)
         Me.Label203.TabIndex = 18
-        Me.Label203.Text = "Label203"
+        Me.Label203.Text = ""
         '
         'Label204
         '
@@ -547,7 +547,7 @@ Partial Class Form143
         Me.Label204.Name = "Label204"
         Me.Label204.Size = New System.Drawing.Size(120, 20)
         Me.Label204.TabIndex = 19
-        Me.Label204.Text = "Label204"
+        Me.Label204.Text = ""
         '
         'Label201
         '
@@ -555,7 +555,7 @@ Partial Class Form143
         Me.Label201.Name = "Label201"
         Me.Label201.Size = New System.Drawing.Size(120, 20)
         Me.Label201.TabIndex = 20
-        Me.Label201.Text = "Label201"
+        Me.Label201.Text = ""
         '
         'Label202
         '
@@ -563,7 +563,7 @@ Partial Class Form143
         Me.Label202.Name = "Label202"
         Me.Label202.Size = New System.Drawing.Size(120, 20)
         Me.Label202.TabIndex = 21
-        Me.Label202.Text = "Label202"
+        Me.Label202.Text = ""
         '
         'Label199
         '
@@ -571,7 +571,7 @@ Partial Class Form143
         Me.Label199.Name = "Label199"
         Me.Label199.Size = New System.Drawing.Size(120, 20)
         Me.Label199.TabIndex = 22
-        Me.Label199.Text = "Label199"
+        Me.Label199.Text = ""
         '
         'Label200
         '
@@ -579,7 +579,7 @@ Partial Class Form143
         Me.Label200.Name = "Label200"
         Me.Label200.Size = New System.Drawing.Size(120, 20)
         Me.Label200.TabIndex = 23
-        Me.Label200.Text = "Label200"
+        Me.Label200.Text = ""
         '
         'Label197
         '
@@ -587,7 +587,7 @@ Partial Class Form143
         Me.Label197.Name = "Label197"
         Me.Label197.Size = New System.Drawing.Size(120, 20)
         Me.Label197.TabIndex = 24
-        Me.Label197.Text = "Label197"
+        Me.Label197.Text = ""
         '
         'Label198
         '
@@ -595,7 +595,7 @@ Partial Class Form143
         Me.Label198.Name = "Label198"
         Me.Label198.Size = New System.Drawing.Size(120, 20)
         Me.Label198.TabIndex = 25
-        Me.Label198.Text = "Label198"
+        Me.Label198.Text = ""
         '
         'Label195
         '
@@ -603,7 +603,7 @@ Partial Class Form143
         Me.Label195.Name = "Label195"
         Me.Label195.Size = New System.Drawing.Size(120, 20)
         Me.Label195.TabIndex = 26
-        Me.Label195.Text = "Label195"
+        Me.Label195.Text = ""
         '
         'Label196
         '
@@ -611,7 +611,7 @@ Partial Class Form143
         Me.Label196.Name = "Label196"
         Me.Label196.Size = New System.Drawing.Size(120, 20)
         Me.Label196.TabIndex = 27
-        Me.Label196.Text = "Label196"
+        Me.Label196.Text = ""
         '
         'Label194
         '
@@ -619,7 +619,7 @@ Partial Class Form143
         Me.Label194.Name = "Label194"
         Me.Label194.Size = New System.Drawing.Size(120, 20)
         Me.Label194.TabIndex = 28
-        Me.Label194.Text = "Label194"
+        Me.Label194.Text = ""
         '
         'Label193
         '
@@ -627,7 +627,7 @@ Partial Class Form143
         Me.Label193.Name = "Label193"
         Me.Label193.Size = New System.Drawing.Size(120, 20)
         Me.Label193.TabIndex = 29
-        Me.Label193.Text = "Label193"
+        Me.Label193.Text = ""
         '
         'Label43
         '
@@ -635,7 +635,7 @@ Partial Class Form143
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 30
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'ComboBox11
         '
@@ -650,7 +650,7 @@ Partial Class Form143
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 32
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'PictureBox1
         '
@@ -672,7 +672,7 @@ Partial Class Form143
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 35
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -680,7 +680,7 @@ Partial Class Form143
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 36
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'TextBox9
         '
@@ -724,7 +724,7 @@ Partial Class Form143
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 42
-        Me.Label217.Text = "Label217"
+        Me.Label217.Text = "تاريخ الفاتورة"
         '
         'Label55
         '
@@ -732,7 +732,7 @@ Partial Class Form143
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 43
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox19
         '
@@ -754,7 +754,7 @@ Partial Class Form143
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 46
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label47
         '
@@ -770,7 +770,7 @@ Partial Class Form143
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 48
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = "المندوب"
         '
         'ToolStrip1
         '
@@ -783,48 +783,48 @@ Partial Class Form143
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = "ملف"
         '
         'ToolStripMenuItem27
         '
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
-        Me.ToolStripMenuItem27.Text = "ToolStripMenuItem27"
+        Me.ToolStripMenuItem27.Text = "التقريب"
         '
         'ToolStripSplitButton1
         '
         Me.ToolStripSplitButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem28})
         Me.ToolStripSplitButton1.Name = "ToolStripSplitButton1"
-        Me.ToolStripSplitButton1.Text = "ToolStripSplitButton1"
+        Me.ToolStripSplitButton1.Text = "طباعة"
         '
         'ToolStripMenuItem28
         '
         Me.ToolStripMenuItem28.Name = "ToolStripMenuItem28"
-        Me.ToolStripMenuItem28.Text = "ToolStripMenuItem28"
+        Me.ToolStripMenuItem28.Text = "طباعة نقطة بيع"
         '
         'ToolStripSplitButton3
         '
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "ToolStripSplitButton3"
+        Me.ToolStripSplitButton3.Text = "الأسعار"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStrip2
         '
@@ -837,17 +837,17 @@ Partial Class Form143
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -857,47 +857,47 @@ Partial Class Form143
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = "تعديل فاتورة"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "طباعة نقطة بيع"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "تذكير"
         '
         'ToolStripButton12
         '
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "ToolStripButton12"
+        Me.ToolStripButton12.Text = "تحديث الأسعار"
         '
         'ToolStripComboBox1
         '
@@ -917,7 +917,7 @@ Partial Class Form143
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 52
-        Me.Label122.Text = "Label122"
+        Me.Label122.Text = ""
         '
         'Label3
         '
@@ -925,7 +925,7 @@ Partial Class Form143
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 53
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'ComboBox3
         '
@@ -947,7 +947,7 @@ Partial Class Form143
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 56
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'RadioButton1
         '
@@ -955,7 +955,7 @@ Partial Class Form143
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 57
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "آجل"
         '
         'Label31
         '
@@ -971,7 +971,7 @@ Partial Class Form143
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 59
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'ListView1
         '
@@ -985,42 +985,42 @@ Partial Class Form143
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = ""
         Me.ColumnHeader8.Width = 100
         '
         'CheckBox1
@@ -1029,7 +1029,7 @@ Partial Class Form143
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 61
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Button1
         '
@@ -1037,7 +1037,7 @@ Partial Class Form143
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 62
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'CheckBox5
         '
@@ -1045,7 +1045,7 @@ Partial Class Form143
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 63
-        Me.CheckBox5.Text = "CheckBox5"
+        Me.CheckBox5.Text = ""
         '
         'Label10
         '
@@ -1053,7 +1053,7 @@ Partial Class Form143
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 64
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label74
         '
@@ -1061,7 +1061,7 @@ Partial Class Form143
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 65
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Label24
         '
@@ -1069,7 +1069,7 @@ Partial Class Form143
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 66
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'TextBox10
         '
@@ -1084,7 +1084,7 @@ Partial Class Form143
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 68
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'Label35
         '
@@ -1092,7 +1092,7 @@ Partial Class Form143
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 69
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label101
         '
@@ -1100,7 +1100,7 @@ Partial Class Form143
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 70
-        Me.Label101.Text = "Label101"
+        Me.Label101.Text = ""
         '
         'Label97
         '
@@ -1108,7 +1108,7 @@ Partial Class Form143
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 71
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = ""
         '
         'Label103
         '
@@ -1116,7 +1116,7 @@ Partial Class Form143
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 72
-        Me.Label103.Text = "Label103"
+        Me.Label103.Text = ""
         '
         'Button3
         '
@@ -1124,7 +1124,7 @@ Partial Class Form143
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 73
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "بطاقة المادة"
         '
         'ListBox3
         '
@@ -1139,7 +1139,7 @@ Partial Class Form143
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 75
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "بحث"
         '
         'ProgressBar1
         '
@@ -1157,37 +1157,37 @@ Partial Class Form143
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "جملة"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "1/2 جملة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "موزع"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "تصدير"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "مفرق"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "مستهلك"
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = "رصيد الكمية"
         '
         'ToolStripSeparator1
         '
@@ -1202,12 +1202,12 @@ Partial Class Form143
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Text = "ToolStripMenuItem8"
+        Me.ToolStripMenuItem8.Text = "سعر آخر بيع عام"
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "سعر آخر بيع للزبون"
         '
         'ToolStripSeparator3
         '
@@ -1217,12 +1217,12 @@ Partial Class Form143
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = "السعر الوسطي"
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = "سعر آخر شراء"
         '
         'ToolStripSeparator4
         '
@@ -1232,42 +1232,42 @@ Partial Class Form143
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = "ربح المادة"
         '
         'ToolStripMenuItem13
         '
         Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Text = "ToolStripMenuItem13"
+        Me.ToolStripMenuItem13.Text = "إجمالي ربح الفاتورة"
         '
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Text = "ToolStripMenuItem18"
+        Me.ToolStripMenuItem18.Text = "الأسطر"
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = "حذف السطر"
         '
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = "حركة المادة"
         '
         'ToolStripMenuItem19
         '
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Text = "ToolStripMenuItem19"
+        Me.ToolStripMenuItem19.Text = "المادة"
         '
         'ToolStripSeparator5
         '
@@ -1296,7 +1296,7 @@ Partial Class Form143
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 79
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "فئة السعر"
         '
         'Label14
         '
@@ -1304,7 +1304,7 @@ Partial Class Form143
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 80
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "رقم الجوال"
         '
         'Label15
         '
@@ -1320,7 +1320,7 @@ Partial Class Form143
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 82
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label17
         '
@@ -1328,7 +1328,7 @@ Partial Class Form143
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 83
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "اسم الحساب"
         '
         'Panel1
         '
@@ -1349,222 +1349,222 @@ Partial Class Form143
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'CalendarColumn2
         '
-        Me.CalendarColumn2.HeaderText = "CalendarColumn2"
+        Me.CalendarColumn2.HeaderText = ""
         Me.CalendarColumn2.Name = "CalendarColumn2"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "الإجمالي"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'CalendarColumn1
         '
-        Me.CalendarColumn1.HeaderText = "CalendarColumn1"
+        Me.CalendarColumn1.HeaderText = ""
         Me.CalendarColumn1.Name = "CalendarColumn1"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "تاريخ الصلاحية"
         Me.Column17.Name = "Column17"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الفرع"
         Me.Column18.Name = "Column18"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = "البطاقة"
         Me.Column24.Name = "Column24"
         '
         'Label18
@@ -1573,7 +1573,7 @@ Partial Class Form143
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 86
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'TextBox3
         '
@@ -1595,7 +1595,7 @@ Partial Class Form143
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 89
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "تاريخ الاستحقاق"
         '
         'DateTimePicker2
         '
@@ -1610,7 +1610,7 @@ Partial Class Form143
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 91
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "خصم بالقيمة"
         '
         'Label25
         '
@@ -1626,7 +1626,7 @@ Partial Class Form143
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 93
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -1650,7 +1650,7 @@ Partial Class Form143
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 96
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'GroupBox22
         '
@@ -1659,7 +1659,7 @@ Partial Class Form143
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox22.TabIndex = 97
-        Me.GroupBox22.Text = "GroupBox22"
+        Me.GroupBox22.Text = "تأكيد الحفظ"
         Me.GroupBox22.Visible = False
         '
         'Button9
@@ -1668,7 +1668,7 @@ Partial Class Form143
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إلغاء"
         '
         'ListView2
         '
@@ -1683,22 +1683,22 @@ Partial Class Form143
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = ""
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = ""
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "ColumnHeader11"
+        Me.ColumnHeader11.Text = ""
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "ColumnHeader12"
+        Me.ColumnHeader12.Text = ""
         Me.ColumnHeader12.Width = 100
         '
         'Button8
@@ -1707,7 +1707,7 @@ Partial Class Form143
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 99
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'ListView3
         '
@@ -1722,57 +1722,57 @@ Partial Class Form143
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "ColumnHeader13"
+        Me.ColumnHeader13.Text = ""
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = ""
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = ""
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = ""
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = ""
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'ComboBox10
@@ -1788,7 +1788,7 @@ Partial Class Form143
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 102
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "نوع الفاتورة"
         '
         'Label36
         '
@@ -1796,7 +1796,7 @@ Partial Class Form143
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 103
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label38
         '
@@ -1804,7 +1804,7 @@ Partial Class Form143
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 104
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إغلاق"
         '
         'MenuStrip1
         '
@@ -1817,42 +1817,42 @@ Partial Class Form143
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "حذف"
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = "استيراد من Excel"
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = "خيارات"
         '
         'ToolStripMenuItem26
         '
         Me.ToolStripMenuItem26.Name = "ToolStripMenuItem26"
-        Me.ToolStripMenuItem26.Text = "ToolStripMenuItem26"
+        Me.ToolStripMenuItem26.Text = "طباعة نقطة بيع"
         '
         'ToolStripMenuItemb1
         '
         Me.ToolStripMenuItemb1.Name = "ToolStripMenuItemb1"
-        Me.ToolStripMenuItemb1.Text = "ToolStripMenuItemb1"
+        Me.ToolStripMenuItemb1.Text = ""
         '
         'Panel2
         '
@@ -1905,7 +1905,7 @@ Partial Class Form143
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 4
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إغلاق"
         '
         'Button6
         '
@@ -1913,7 +1913,7 @@ Partial Class Form143
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 5
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "تعديل"
         '
         'Label39
         '
@@ -1921,7 +1921,7 @@ Partial Class Form143
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 107
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Panel3
         '
@@ -1939,7 +1939,7 @@ Partial Class Form143
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'ComboBox5
         '
@@ -1954,7 +1954,7 @@ Partial Class Form143
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 109
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'ComboBox1
         '
@@ -1986,7 +1986,7 @@ Partial Class Form143
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 113
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "رقم المستند"
         '
         'TextBox7
         '
@@ -2001,7 +2001,7 @@ Partial Class Form143
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 115
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'TextBox6
         '
@@ -2016,7 +2016,7 @@ Partial Class Form143
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 117
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "الخصم"
         '
         'Label23
         '
@@ -2040,7 +2040,7 @@ Partial Class Form143
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 120
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label19
         '
@@ -2048,7 +2048,7 @@ Partial Class Form143
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 121
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label8
         '
@@ -2056,7 +2056,7 @@ Partial Class Form143
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 122
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label7
         '
@@ -2064,7 +2064,7 @@ Partial Class Form143
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 123
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'Label6
         '
@@ -2072,7 +2072,7 @@ Partial Class Form143
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 124
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label5
         '
@@ -2080,7 +2080,7 @@ Partial Class Form143
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 125
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox2
         '
@@ -2095,7 +2095,7 @@ Partial Class Form143
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 127
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "اسم الزبون"
         '
         'TextBox8
         '
@@ -2110,7 +2110,7 @@ Partial Class Form143
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 129
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "أجور النقل"
         '
         'ComboBox2
         '
@@ -2140,7 +2140,7 @@ Partial Class Form143
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 133
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label1
         '
@@ -2148,7 +2148,7 @@ Partial Class Form143
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 134
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'Label48
         '
@@ -2164,7 +2164,7 @@ Partial Class Form143
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 136
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'DomainUpDown1
         '
@@ -2180,7 +2180,7 @@ Partial Class Form143
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 138
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'ComboBox4
         '
@@ -2195,7 +2195,7 @@ Partial Class Form143
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 140
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'ListBox13
         '
@@ -2224,7 +2224,7 @@ Partial Class Form143
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 144
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = "نسبة الخصم"
         '
         'Label126
         '
@@ -2232,7 +2232,7 @@ Partial Class Form143
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 145
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "مركز الكلفة"
         '
         'ComboBox7
         '
@@ -2247,7 +2247,7 @@ Partial Class Form143
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 147
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "نقدي"
         '
         'RadioButton4
         '
@@ -2255,7 +2255,7 @@ Partial Class Form143
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 148
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "بطاقة"
         '
         'TextBox18
         '
@@ -2270,7 +2270,7 @@ Partial Class Form143
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 150
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = "جوال الزبون"
         '
         'OpenFileDialog1
         '

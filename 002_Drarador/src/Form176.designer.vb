@@ -407,7 +407,7 @@ Partial Class Form176
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 0
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'GroupBox23
         '
@@ -416,7 +416,7 @@ Partial Class Form176
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 1
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -425,7 +425,7 @@ Partial Class Form176
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -433,7 +433,7 @@ Partial Class Form176
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 2
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -441,7 +441,7 @@ Partial Class Form176
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 3
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -449,7 +449,7 @@ Partial Class Form176
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 4
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -457,7 +457,7 @@ Partial Class Form176
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 5
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -465,7 +465,7 @@ Partial Class Form176
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 6
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label41
         '
@@ -481,7 +481,7 @@ Partial Class Form176
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 8
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label44
         '
@@ -489,7 +489,7 @@ Partial Class Form176
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 9
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'PictureBox1
         '
@@ -525,7 +525,7 @@ Partial Class Form176
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 14
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "طريقة التسليم"
         '
         'DataGridView2
         '
@@ -539,242 +539,242 @@ Partial Class Form176
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'CalendarColumn2
         '
-        Me.CalendarColumn2.HeaderText = "CalendarColumn2"
+        Me.CalendarColumn2.HeaderText = ""
         Me.CalendarColumn2.Name = "CalendarColumn2"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.HeaderText = ""
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'DataGridViewTextBoxColumn27
         '
-        Me.DataGridViewTextBoxColumn27.HeaderText = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.HeaderText = ""
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         '
         'DataGridViewTextBoxColumn28
         '
-        Me.DataGridViewTextBoxColumn28.HeaderText = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.HeaderText = ""
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         '
         'DataGridViewTextBoxColumn29
         '
-        Me.DataGridViewTextBoxColumn29.HeaderText = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.HeaderText = ""
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         '
         'DataGridViewTextBoxColumn30
         '
-        Me.DataGridViewTextBoxColumn30.HeaderText = "DataGridViewTextBoxColumn30"
+        Me.DataGridViewTextBoxColumn30.HeaderText = ""
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         '
         'DataGridViewTextBoxColumn31
         '
-        Me.DataGridViewTextBoxColumn31.HeaderText = "DataGridViewTextBoxColumn31"
+        Me.DataGridViewTextBoxColumn31.HeaderText = ""
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         '
         'DataGridViewTextBoxColumn32
         '
-        Me.DataGridViewTextBoxColumn32.HeaderText = "DataGridViewTextBoxColumn32"
+        Me.DataGridViewTextBoxColumn32.HeaderText = ""
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         '
         'DataGridViewTextBoxColumn33
         '
-        Me.DataGridViewTextBoxColumn33.HeaderText = "DataGridViewTextBoxColumn33"
+        Me.DataGridViewTextBoxColumn33.HeaderText = ""
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         '
         'DataGridViewTextBoxColumn34
         '
-        Me.DataGridViewTextBoxColumn34.HeaderText = "DataGridViewTextBoxColumn34"
+        Me.DataGridViewTextBoxColumn34.HeaderText = ""
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
         '
         'DataGridViewTextBoxColumn35
         '
-        Me.DataGridViewTextBoxColumn35.HeaderText = "DataGridViewTextBoxColumn35"
+        Me.DataGridViewTextBoxColumn35.HeaderText = ""
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
         '
         'DataGridViewTextBoxColumn36
         '
-        Me.DataGridViewTextBoxColumn36.HeaderText = "DataGridViewTextBoxColumn36"
+        Me.DataGridViewTextBoxColumn36.HeaderText = ""
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
         '
         'DataGridViewTextBoxColumn37
         '
-        Me.DataGridViewTextBoxColumn37.HeaderText = "DataGridViewTextBoxColumn37"
+        Me.DataGridViewTextBoxColumn37.HeaderText = ""
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
         '
         'DataGridViewTextBoxColumn38
         '
-        Me.DataGridViewTextBoxColumn38.HeaderText = "DataGridViewTextBoxColumn38"
+        Me.DataGridViewTextBoxColumn38.HeaderText = ""
         Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
         '
         'DataGridViewTextBoxColumn39
         '
-        Me.DataGridViewTextBoxColumn39.HeaderText = "DataGridViewTextBoxColumn39"
+        Me.DataGridViewTextBoxColumn39.HeaderText = ""
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = "DataGridViewTextBoxColumn43"
+        Me.DataGridViewTextBoxColumn43.HeaderText = ""
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'Column53
         '
-        Me.Column53.HeaderText = "Column53"
+        Me.Column53.HeaderText = ""
         Me.Column53.Name = "Column53"
         '
         'Column54
         '
-        Me.Column54.HeaderText = "Column54"
+        Me.Column54.HeaderText = "رمز المادة"
         Me.Column54.Name = "Column54"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = "اسم المادة"
         Me.Column30.Name = "Column30"
         '
         'Column50
         '
-        Me.Column50.HeaderText = "Column50"
+        Me.Column50.HeaderText = "اللون"
         Me.Column50.Name = "Column50"
         '
         'Column51
         '
-        Me.Column51.HeaderText = "Column51"
+        Me.Column51.HeaderText = "المصدر"
         Me.Column51.Name = "Column51"
         '
         'Column52
         '
-        Me.Column52.HeaderText = "Column52"
+        Me.Column52.HeaderText = "الوصف"
         Me.Column52.Name = "Column52"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "Column31"
+        Me.Column31.HeaderText = "الوحدة"
         Me.Column31.Name = "Column31"
         '
         'Column33
         '
-        Me.Column33.HeaderText = "Column33"
+        Me.Column33.HeaderText = "باركود 2"
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "Column34"
+        Me.Column34.HeaderText = "وحدة 2"
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "Column35"
+        Me.Column35.HeaderText = "باركود 3"
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "Column36"
+        Me.Column36.HeaderText = "وحدة 3"
         Me.Column36.Name = "Column36"
         '
         'Column37
         '
-        Me.Column37.HeaderText = "Column37"
+        Me.Column37.HeaderText = "الكمية الحالية"
         Me.Column37.Name = "Column37"
         '
         'Column38
         '
-        Me.Column38.HeaderText = "Column38"
+        Me.Column38.HeaderText = "سعر الجملة"
         Me.Column38.Name = "Column38"
         '
         'Column39
         '
-        Me.Column39.HeaderText = "Column39"
+        Me.Column39.HeaderText = "سعر 1/2 الجملة"
         Me.Column39.Name = "Column39"
         '
         'Column40
         '
-        Me.Column40.HeaderText = "Column40"
+        Me.Column40.HeaderText = "سعر الموزع"
         Me.Column40.Name = "Column40"
         '
         'Column41
         '
-        Me.Column41.HeaderText = "Column41"
+        Me.Column41.HeaderText = "سعر التصدير"
         Me.Column41.Name = "Column41"
         '
         'Column42
         '
-        Me.Column42.HeaderText = "Column42"
+        Me.Column42.HeaderText = "سعر المفرق"
         Me.Column42.Name = "Column42"
         '
         'Column45
         '
-        Me.Column45.HeaderText = "Column45"
+        Me.Column45.HeaderText = "سعر المستهلك"
         Me.Column45.Name = "Column45"
         '
         'Column46
         '
-        Me.Column46.HeaderText = "Column46"
+        Me.Column46.HeaderText = "الوسطي"
         Me.Column46.Name = "Column46"
         '
         'Column47
         '
-        Me.Column47.HeaderText = "Column47"
+        Me.Column47.HeaderText = "آخر شراء"
         Me.Column47.Name = "Column47"
         '
         'Column48
         '
-        Me.Column48.HeaderText = "Column48"
+        Me.Column48.HeaderText = "آخر بيع"
         Me.Column48.Name = "Column48"
         '
         'DateTimePicker1
@@ -798,7 +798,7 @@ Partial Class Form176
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 18
-        Me.Label217.Text = "Label217"
+        Me.Label217.Text = ""
         '
         'Label55
         '
@@ -806,7 +806,7 @@ Partial Class Form176
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 19
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox19
         '
@@ -828,7 +828,7 @@ Partial Class Form176
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 22
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label47
         '
@@ -844,7 +844,7 @@ Partial Class Form176
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 24
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = "المندوب"
         '
         'ToolStrip1
         '
@@ -857,23 +857,23 @@ Partial Class Form176
         'ToolStripMenuItemb1
         '
         Me.ToolStripMenuItemb1.Name = "ToolStripMenuItemb1"
-        Me.ToolStripMenuItemb1.Text = "ToolStripMenuItemb1"
+        Me.ToolStripMenuItemb1.Text = ""
         '
         'ToolStripSplitButton3
         '
         Me.ToolStripSplitButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem29})
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "ToolStripSplitButton3"
+        Me.ToolStripSplitButton3.Text = "الأسعار"
         '
         'ToolStripMenuItem29
         '
         Me.ToolStripMenuItem29.Name = "ToolStripMenuItem29"
-        Me.ToolStripMenuItem29.Text = "ToolStripMenuItem29"
+        Me.ToolStripMenuItem29.Text = "أسعار المادة"
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = "رقم الفاتورة"
         '
         'ToolStripComboBox2
         '
@@ -883,7 +883,7 @@ Partial Class Form176
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = "ToolStripLabel7"
+        Me.ToolStripLabel7.Text = ""
         '
         'ToolStripComboBox3
         '
@@ -893,27 +893,27 @@ Partial Class Form176
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = ""
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStrip2
         '
@@ -926,17 +926,17 @@ Partial Class Form176
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -946,37 +946,37 @@ Partial Class Form176
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = "تعديل فاتورة"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "تذكير"
         '
         'ToolStripComboBox1
         '
@@ -991,12 +991,12 @@ Partial Class Form176
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "طباعة نقطة بيع"
         '
         'ToolStripButton12
         '
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "ToolStripButton12"
+        Me.ToolStripButton12.Text = "طباعة"
         '
         'Label3
         '
@@ -1004,7 +1004,7 @@ Partial Class Form176
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 27
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'ComboBox3
         '
@@ -1026,7 +1026,7 @@ Partial Class Form176
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 30
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'RadioButton1
         '
@@ -1034,7 +1034,7 @@ Partial Class Form176
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 31
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "آجل"
         '
         'Label31
         '
@@ -1050,7 +1050,7 @@ Partial Class Form176
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 33
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'CheckBox1
         '
@@ -1058,7 +1058,7 @@ Partial Class Form176
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Button1
         '
@@ -1066,7 +1066,7 @@ Partial Class Form176
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 35
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'Label10
         '
@@ -1074,7 +1074,7 @@ Partial Class Form176
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 36
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label74
         '
@@ -1082,7 +1082,7 @@ Partial Class Form176
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 37
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Label24
         '
@@ -1090,7 +1090,7 @@ Partial Class Form176
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 38
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'ComboBox5
         '
@@ -1105,7 +1105,7 @@ Partial Class Form176
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 40
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'Button3
         '
@@ -1113,7 +1113,7 @@ Partial Class Form176
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 41
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "بطاقة المادة"
         '
         'ListBox3
         '
@@ -1128,7 +1128,7 @@ Partial Class Form176
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 43
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "بحث"
         '
         'ProgressBar1
         '
@@ -1146,37 +1146,37 @@ Partial Class Form176
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "جملة"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "1/2 جملة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "موزع"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "تصدير"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "مفرق"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "مستهلك"
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = "رصيد الكمية"
         '
         'ToolStripSeparator1
         '
@@ -1191,12 +1191,12 @@ Partial Class Form176
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Text = "ToolStripMenuItem8"
+        Me.ToolStripMenuItem8.Text = "سعر آخر بيع عام"
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "سعر آخر بيع للزبون"
         '
         'ToolStripSeparator3
         '
@@ -1206,12 +1206,12 @@ Partial Class Form176
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = "السعر الوسطي"
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = "سعر آخر شراء"
         '
         'ToolStripSeparator4
         '
@@ -1221,42 +1221,42 @@ Partial Class Form176
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = "ربح المادة"
         '
         'ToolStripMenuItem13
         '
         Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Text = "ToolStripMenuItem13"
+        Me.ToolStripMenuItem13.Text = "إجمالي ربح الفاتورة"
         '
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Text = "ToolStripMenuItem18"
+        Me.ToolStripMenuItem18.Text = "جديد"
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = "حذف السطر"
         '
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = "حركة المادة"
         '
         'ToolStripMenuItem19
         '
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Text = "ToolStripMenuItem19"
+        Me.ToolStripMenuItem19.Text = "المادة"
         '
         'ToolStripSeparator5
         '
@@ -1285,7 +1285,7 @@ Partial Class Form176
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 47
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "فئة السعر"
         '
         'Panel1
         '
@@ -1307,287 +1307,287 @@ Partial Class Form176
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'CalendarColumn1
         '
-        Me.CalendarColumn1.HeaderText = "CalendarColumn1"
+        Me.CalendarColumn1.HeaderText = ""
         Me.CalendarColumn1.Name = "CalendarColumn1"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'DataGridViewTextBoxColumn40
         '
-        Me.DataGridViewTextBoxColumn40.HeaderText = "DataGridViewTextBoxColumn40"
+        Me.DataGridViewTextBoxColumn40.HeaderText = ""
         Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
         '
         'DataGridViewTextBoxColumn41
         '
-        Me.DataGridViewTextBoxColumn41.HeaderText = "DataGridViewTextBoxColumn41"
+        Me.DataGridViewTextBoxColumn41.HeaderText = ""
         Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
         '
         'DataGridViewTextBoxColumn42
         '
-        Me.DataGridViewTextBoxColumn42.HeaderText = "DataGridViewTextBoxColumn42"
+        Me.DataGridViewTextBoxColumn42.HeaderText = ""
         Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = ""
         Me.Column25.Name = "Column25"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column56
         '
-        Me.Column56.HeaderText = "Column56"
+        Me.Column56.HeaderText = ""
         Me.Column56.Name = "Column56"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column57
         '
-        Me.Column57.HeaderText = "Column57"
+        Me.Column57.HeaderText = ""
         Me.Column57.Name = "Column57"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "الإجمالي"
         Me.Column9.Name = "Column9"
         '
         'Column29
         '
-        Me.Column29.HeaderText = "Column29"
+        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column43
         '
-        Me.Column43.HeaderText = "Column43"
+        Me.Column43.HeaderText = ""
         Me.Column43.Name = "Column43"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'Column44
         '
-        Me.Column44.HeaderText = "Column44"
+        Me.Column44.HeaderText = "بعد الضريبة"
         Me.Column44.Name = "Column44"
         '
         'Column49
         '
-        Me.Column49.HeaderText = "Column49"
+        Me.Column49.HeaderText = ""
         Me.Column49.Name = "Column49"
         '
         'Column55
         '
-        Me.Column55.HeaderText = "Column55"
+        Me.Column55.HeaderText = "نوع الضريبة"
         Me.Column55.Name = "Column55"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "تاريخ الصلاحية"
         Me.Column17.Name = "Column17"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الفرع"
         Me.Column18.Name = "Column18"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = "البطاقة"
         Me.Column24.Name = "Column24"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = ""
         Me.Column26.Name = "Column26"
         '
         'Column28
         '
-        Me.Column28.HeaderText = "Column28"
+        Me.Column28.HeaderText = "معامل التحويل"
         Me.Column28.Name = "Column28"
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = "DataGridViewTextBoxColumn44"
+        Me.DataGridViewTextBoxColumn44.HeaderText = ""
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = "DataGridViewTextBoxColumn45"
+        Me.DataGridViewTextBoxColumn45.HeaderText = ""
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = "DataGridViewTextBoxColumn46"
+        Me.DataGridViewTextBoxColumn46.HeaderText = ""
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = "DataGridViewTextBoxColumn47"
+        Me.DataGridViewTextBoxColumn47.HeaderText = ""
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'DataGridViewTextBoxColumn48
         '
-        Me.DataGridViewTextBoxColumn48.HeaderText = "DataGridViewTextBoxColumn48"
+        Me.DataGridViewTextBoxColumn48.HeaderText = ""
         Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
         '
         'TextBox3
@@ -1610,7 +1610,7 @@ Partial Class Form176
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 52
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "تاريخ الاستحقاق"
         '
         'DateTimePicker2
         '
@@ -1625,7 +1625,7 @@ Partial Class Form176
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 54
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "خصم بالقيمة"
         '
         'Label25
         '
@@ -1641,7 +1641,7 @@ Partial Class Form176
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 56
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -1665,7 +1665,7 @@ Partial Class Form176
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 59
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'ComboBox10
         '
@@ -1680,7 +1680,7 @@ Partial Class Form176
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 61
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "نوع الفاتورة"
         '
         'Label36
         '
@@ -1688,7 +1688,7 @@ Partial Class Form176
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 62
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Panel3
         '
@@ -1713,7 +1713,7 @@ Partial Class Form176
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'TextBox15
         '
@@ -1728,7 +1728,7 @@ Partial Class Form176
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 65
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'TextBox20
         '
@@ -1764,7 +1764,7 @@ Partial Class Form176
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 70
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'CheckBox6
         '
@@ -1772,7 +1772,7 @@ Partial Class Form176
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 71
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = ""
         '
         'ComboBox14
         '
@@ -1787,7 +1787,7 @@ Partial Class Form176
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 73
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'ButtonX3
         '
@@ -1795,7 +1795,7 @@ Partial Class Form176
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX3.TabIndex = 74
-        Me.ButtonX3.Text = "ButtonX3"
+        Me.ButtonX3.Text = "إعادة ترقيم الأسطر"
         '
         'ButtonX2
         '
@@ -1803,7 +1803,7 @@ Partial Class Form176
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 75
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = "مدير العملاء"
         '
         'ButtonX1
         '
@@ -1811,7 +1811,7 @@ Partial Class Form176
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 76
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "إغلاق"
         '
         'MenuStrip1
         '
@@ -1824,52 +1824,52 @@ Partial Class Form176
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = "ملف"
         '
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "حذف"
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = "استيراد من Excel"
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = "فتح فاتورة"
         '
         'ToolStripMenuItem26
         '
         Me.ToolStripMenuItem26.Name = "ToolStripMenuItem26"
-        Me.ToolStripMenuItem26.Text = "ToolStripMenuItem26"
+        Me.ToolStripMenuItem26.Text = "طباعة نقطة بيع"
         '
         'ToolStripMenuItem27
         '
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
-        Me.ToolStripMenuItem27.Text = "ToolStripMenuItem27"
+        Me.ToolStripMenuItem27.Text = "التقريب"
         '
         'ToolStripMenuItem33
         '
         Me.ToolStripMenuItem33.Name = "ToolStripMenuItem33"
-        Me.ToolStripMenuItem33.Text = "ToolStripMenuItem33"
+        Me.ToolStripMenuItem33.Text = "اختيار مواد متعددة"
         '
         'ComboBox21
         '
@@ -1885,7 +1885,7 @@ Partial Class Form176
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 79
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'ListBox7
         '
@@ -1972,7 +1972,7 @@ Partial Class Form176
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 91
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إغلاق"
         '
         'TextBox41
         '
@@ -1987,7 +1987,7 @@ Partial Class Form176
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 93
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'TextBox40
         '
@@ -2026,7 +2026,7 @@ Partial Class Form176
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 98
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "رقم المستند"
         '
         'TextBox7
         '
@@ -2041,7 +2041,7 @@ Partial Class Form176
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 100
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'TextBox6
         '
@@ -2056,7 +2056,7 @@ Partial Class Form176
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 102
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label22
         '
@@ -2072,7 +2072,7 @@ Partial Class Form176
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 104
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label19
         '
@@ -2080,7 +2080,7 @@ Partial Class Form176
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 105
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label8
         '
@@ -2088,7 +2088,7 @@ Partial Class Form176
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 106
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label7
         '
@@ -2096,7 +2096,7 @@ Partial Class Form176
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 107
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'Label6
         '
@@ -2104,7 +2104,7 @@ Partial Class Form176
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 108
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label5
         '
@@ -2112,7 +2112,7 @@ Partial Class Form176
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 109
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox2
         '
@@ -2127,7 +2127,7 @@ Partial Class Form176
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 111
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'TextBox8
         '
@@ -2142,7 +2142,7 @@ Partial Class Form176
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 113
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "أجور النقل"
         '
         'ComboBox2
         '
@@ -2172,7 +2172,7 @@ Partial Class Form176
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 117
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label1
         '
@@ -2180,7 +2180,7 @@ Partial Class Form176
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 118
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'Label48
         '
@@ -2196,7 +2196,7 @@ Partial Class Form176
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 120
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'DomainUpDown1
         '
@@ -2212,7 +2212,7 @@ Partial Class Form176
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 122
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'ComboBox4
         '
@@ -2227,7 +2227,7 @@ Partial Class Form176
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 124
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'ListBox13
         '
@@ -2256,7 +2256,7 @@ Partial Class Form176
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 128
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = ""
         '
         'Label126
         '
@@ -2264,7 +2264,7 @@ Partial Class Form176
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 129
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "مركز الكلفة"
         '
         'ComboBox7
         '
@@ -2279,7 +2279,7 @@ Partial Class Form176
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 131
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "نقدي"
         '
         'RadioButton4
         '
@@ -2287,7 +2287,7 @@ Partial Class Form176
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 132
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "بطاقة"
         '
         'TextBox18
         '
@@ -2302,7 +2302,7 @@ Partial Class Form176
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 134
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = "جوال الزبون"
         '
         'Panel4
         '
@@ -2320,7 +2320,7 @@ Partial Class Form176
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -2328,7 +2328,7 @@ Partial Class Form176
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'RadioButton6
         '
@@ -2336,7 +2336,7 @@ Partial Class Form176
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'PrintDocument1
         '

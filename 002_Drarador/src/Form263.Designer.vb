@@ -640,7 +640,7 @@ Partial Class Form263
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 2
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "فئة السعر"
         '
         'Panel1
         '
@@ -662,292 +662,292 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'CalendarColumn1
         '
-        Me.CalendarColumn1.HeaderText = "CalendarColumn1"
+        Me.CalendarColumn1.HeaderText = ""
         Me.CalendarColumn1.Name = "CalendarColumn1"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = ""
         Me.Column25.Name = "Column25"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column56
         '
-        Me.Column56.HeaderText = "Column56"
+        Me.Column56.HeaderText = ""
         Me.Column56.Name = "Column56"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column61
         '
-        Me.Column61.HeaderText = "Column61"
+        Me.Column61.HeaderText = ""
         Me.Column61.Name = "Column61"
         '
         'Column57
         '
-        Me.Column57.HeaderText = "Column57"
+        Me.Column57.HeaderText = ""
         Me.Column57.Name = "Column57"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "الإجمالي"
         Me.Column9.Name = "Column9"
         '
         'Column29
         '
-        Me.Column29.HeaderText = "Column29"
+        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column43
         '
-        Me.Column43.HeaderText = "Column43"
+        Me.Column43.HeaderText = ""
         Me.Column43.Name = "Column43"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'Column44
         '
-        Me.Column44.HeaderText = "Column44"
+        Me.Column44.HeaderText = "بعد الضريبة"
         Me.Column44.Name = "Column44"
         '
         'Column49
         '
-        Me.Column49.HeaderText = "Column49"
+        Me.Column49.HeaderText = ""
         Me.Column49.Name = "Column49"
         '
         'Column55
         '
-        Me.Column55.HeaderText = "Column55"
+        Me.Column55.HeaderText = "نوع الضريبة"
         Me.Column55.Name = "Column55"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "تاريخ الصلاحية"
         Me.Column17.Name = "Column17"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الفرع"
         Me.Column18.Name = "Column18"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = "البطاقة"
         Me.Column24.Name = "Column24"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = ""
         Me.Column26.Name = "Column26"
         '
         'Column27
         '
-        Me.Column27.HeaderText = "Column27"
+        Me.Column27.HeaderText = "أدنى سعر بيع"
         Me.Column27.Name = "Column27"
         '
         'Column28
         '
-        Me.Column28.HeaderText = "Column28"
+        Me.Column28.HeaderText = "معامل التحويل"
         Me.Column28.Name = "Column28"
         '
         'Column60
         '
-        Me.Column60.HeaderText = "Column60"
+        Me.Column60.HeaderText = ""
         Me.Column60.Name = "Column60"
         '
         'Column62
         '
-        Me.Column62.HeaderText = "Column62"
+        Me.Column62.HeaderText = "نوع العمولة"
         Me.Column62.Name = "Column62"
         '
         'Column68
         '
-        Me.Column68.HeaderText = "Column68"
+        Me.Column68.HeaderText = "نوع العمولة 2"
         Me.Column68.Name = "Column68"
         '
         'Column69
         '
-        Me.Column69.HeaderText = "Column69"
+        Me.Column69.HeaderText = "نسبة إضافية"
         Me.Column69.Name = "Column69"
         '
         'Column63
         '
-        Me.Column63.HeaderText = "Column63"
+        Me.Column63.HeaderText = "عمولة الوحدة"
         Me.Column63.Name = "Column63"
         '
         'Column64
         '
-        Me.Column64.HeaderText = "Column64"
+        Me.Column64.HeaderText = "عمولة السطر"
         Me.Column64.Name = "Column64"
         '
         'Column65
         '
-        Me.Column65.HeaderText = "Column65"
+        Me.Column65.HeaderText = "نسبة العمولة"
         Me.Column65.Name = "Column65"
         '
         'Column66
         '
-        Me.Column66.HeaderText = "Column66"
+        Me.Column66.HeaderText = "عمولة الوحدة 2"
         Me.Column66.Name = "Column66"
         '
         'Column67
         '
-        Me.Column67.HeaderText = "Column67"
+        Me.Column67.HeaderText = "عمولة السطر 2"
         Me.Column67.Name = "Column67"
         '
         'TextBox3
@@ -970,7 +970,7 @@ Partial Class Form263
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 7
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "تاريخ الاستحقاق"
         '
         'DateTimePicker2
         '
@@ -985,7 +985,7 @@ Partial Class Form263
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 9
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "خصم بالقيمة"
         '
         'Button5
         '
@@ -993,7 +993,7 @@ Partial Class Form263
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 10
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'GroupBox22
         '
@@ -1002,7 +1002,7 @@ Partial Class Form263
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox22.TabIndex = 11
-        Me.GroupBox22.Text = "GroupBox22"
+        Me.GroupBox22.Text = "تأكيد الحفظ"
         Me.GroupBox22.Visible = False
         '
         'Button9
@@ -1011,7 +1011,7 @@ Partial Class Form263
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إلغاء"
         '
         'ListView2
         '
@@ -1026,22 +1026,22 @@ Partial Class Form263
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = ""
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = ""
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "ColumnHeader11"
+        Me.ColumnHeader11.Text = ""
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "ColumnHeader12"
+        Me.ColumnHeader12.Text = ""
         Me.ColumnHeader12.Width = 100
         '
         'Button8
@@ -1050,7 +1050,7 @@ Partial Class Form263
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 13
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'ListView3
         '
@@ -1065,57 +1065,57 @@ Partial Class Form263
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "ColumnHeader13"
+        Me.ColumnHeader13.Text = ""
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = ""
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = ""
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = ""
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = ""
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'ComboBox1
@@ -1147,7 +1147,7 @@ Partial Class Form263
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 18
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "رقم المستند"
         '
         'TextBox7
         '
@@ -1162,7 +1162,7 @@ Partial Class Form263
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 20
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label22
         '
@@ -1178,7 +1178,7 @@ Partial Class Form263
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 22
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label19
         '
@@ -1186,7 +1186,7 @@ Partial Class Form263
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 23
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label8
         '
@@ -1194,7 +1194,7 @@ Partial Class Form263
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 24
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label7
         '
@@ -1202,7 +1202,7 @@ Partial Class Form263
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 25
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'Label6
         '
@@ -1210,7 +1210,7 @@ Partial Class Form263
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 26
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label5
         '
@@ -1218,7 +1218,7 @@ Partial Class Form263
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 27
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox2
         '
@@ -1233,7 +1233,7 @@ Partial Class Form263
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 29
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'TextBox8
         '
@@ -1248,7 +1248,7 @@ Partial Class Form263
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 31
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "أجور النقل"
         '
         'ComboBox2
         '
@@ -1278,7 +1278,7 @@ Partial Class Form263
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 35
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label1
         '
@@ -1286,7 +1286,7 @@ Partial Class Form263
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 36
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'Label48
         '
@@ -1302,7 +1302,7 @@ Partial Class Form263
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 38
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'DomainUpDown1
         '
@@ -1318,7 +1318,7 @@ Partial Class Form263
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 40
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'ComboBox4
         '
@@ -1333,7 +1333,7 @@ Partial Class Form263
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 42
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'ListBox13
         '
@@ -1362,7 +1362,7 @@ Partial Class Form263
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 46
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = "نسبة الخصم"
         '
         'Label126
         '
@@ -1370,7 +1370,7 @@ Partial Class Form263
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 47
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "مركز الكلفة"
         '
         'ComboBox7
         '
@@ -1385,7 +1385,7 @@ Partial Class Form263
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 49
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "نقدي"
         '
         'RadioButton4
         '
@@ -1393,7 +1393,7 @@ Partial Class Form263
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 50
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "بطاقة"
         '
         'TextBox18
         '
@@ -1408,7 +1408,7 @@ Partial Class Form263
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 52
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = "جوال الزبون"
         '
         'ComboBox10
         '
@@ -1423,7 +1423,7 @@ Partial Class Form263
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 54
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "نوع الفاتورة"
         '
         'Label36
         '
@@ -1431,7 +1431,7 @@ Partial Class Form263
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 55
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label38
         '
@@ -1439,7 +1439,7 @@ Partial Class Form263
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 56
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إغلاق"
         '
         'MenuStrip1
         '
@@ -1457,12 +1457,12 @@ Partial Class Form263
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Text = "ToolStripMenuItem8"
+        Me.ToolStripMenuItem8.Text = "سعر آخر بيع عام"
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "سعر آخر بيع للزبون"
         '
         'ToolStripSeparator3
         '
@@ -1472,12 +1472,12 @@ Partial Class Form263
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = "السعر الوسطي"
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = "سعر آخر شراء"
         '
         'ToolStripSeparator4
         '
@@ -1487,42 +1487,42 @@ Partial Class Form263
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = "ربح المادة"
         '
         'ToolStripMenuItem13
         '
         Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Text = "ToolStripMenuItem13"
+        Me.ToolStripMenuItem13.Text = "إجمالي ربح الفاتورة"
         '
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Text = "ToolStripMenuItem18"
+        Me.ToolStripMenuItem18.Text = "الأسطر"
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = "حذف السطر"
         '
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = "حركة المادة"
         '
         'ToolStripMenuItem19
         '
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Text = "ToolStripMenuItem19"
+        Me.ToolStripMenuItem19.Text = "المادة"
         '
         'ToolStripSeparator5
         '
@@ -1532,73 +1532,73 @@ Partial Class Form263
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "حذف"
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = "استيراد من Excel"
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = "خيارات"
         '
         'ToolStripMenuItem26
         '
         Me.ToolStripMenuItem26.Name = "ToolStripMenuItem26"
-        Me.ToolStripMenuItem26.Text = "ToolStripMenuItem26"
+        Me.ToolStripMenuItem26.Text = "طباعة نقطة بيع"
         '
         'ToolStripMenuItemb1
         '
         Me.ToolStripMenuItemb1.Name = "ToolStripMenuItemb1"
-        Me.ToolStripMenuItemb1.Text = "ToolStripMenuItemb1"
+        Me.ToolStripMenuItemb1.Text = ""
         '
         'ToolStripMenuItem27
         '
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
-        Me.ToolStripMenuItem27.Text = "ToolStripMenuItem27"
+        Me.ToolStripMenuItem27.Text = "التقريب"
         '
         'ToolStripSplitButton3
         '
         Me.ToolStripSplitButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem29, Me.ToolStripMenuItem33, Me.ToolStripMenuItem})
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "ToolStripSplitButton3"
+        Me.ToolStripSplitButton3.Text = "الأسعار"
         '
         'ToolStripMenuItem29
         '
         Me.ToolStripMenuItem29.Name = "ToolStripMenuItem29"
-        Me.ToolStripMenuItem29.Text = "ToolStripMenuItem29"
+        Me.ToolStripMenuItem29.Text = "أسعار المادة"
         '
         'ToolStripMenuItem33
         '
         Me.ToolStripMenuItem33.Name = "ToolStripMenuItem33"
-        Me.ToolStripMenuItem33.Text = "ToolStripMenuItem33"
+        Me.ToolStripMenuItem33.Text = "اختيار مواد متعددة"
         '
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = "ملف"
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = "رقم الفاتورة"
         '
         'ToolStripComboBox2
         '
@@ -1608,7 +1608,7 @@ Partial Class Form263
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = "ToolStripLabel7"
+        Me.ToolStripLabel7.Text = ""
         '
         'ToolStripComboBox3
         '
@@ -1618,7 +1618,7 @@ Partial Class Form263
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = ""
         '
         'ToolStripComboBox4
         '
@@ -1628,22 +1628,22 @@ Partial Class Form263
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'ToolStripButton13
         '
         Me.ToolStripButton13.Name = "ToolStripButton13"
-        Me.ToolStripButton13.Text = "ToolStripButton13"
+        Me.ToolStripButton13.Text = "طباعة نقطة بيع"
         '
         'ToolStripButton14
         '
         Me.ToolStripButton14.Name = "ToolStripButton14"
-        Me.ToolStripButton14.Text = "ToolStripButton14"
+        Me.ToolStripButton14.Text = "طباعة"
         '
         'Panel2
         '
@@ -1665,7 +1665,7 @@ Partial Class Form263
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 0
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إغلاق"
         '
         'Button6
         '
@@ -1673,7 +1673,7 @@ Partial Class Form263
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 1
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "تعديل"
         '
         'TextBox23
         '
@@ -1711,7 +1711,7 @@ Partial Class Form263
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 59
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'GroupBox23
         '
@@ -1720,7 +1720,7 @@ Partial Class Form263
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 60
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -1729,7 +1729,7 @@ Partial Class Form263
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -1737,7 +1737,7 @@ Partial Class Form263
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 61
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -1745,7 +1745,7 @@ Partial Class Form263
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 62
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -1753,7 +1753,7 @@ Partial Class Form263
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 63
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -1761,7 +1761,7 @@ Partial Class Form263
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 64
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -1769,7 +1769,7 @@ Partial Class Form263
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 65
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label41
         '
@@ -1785,7 +1785,7 @@ Partial Class Form263
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 67
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'PictureBox1
         '
@@ -1796,7 +1796,7 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'TextBox4
@@ -1812,7 +1812,7 @@ Partial Class Form263
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 70
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -1820,7 +1820,7 @@ Partial Class Form263
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 71
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'TextBox9
         '
@@ -1838,7 +1838,7 @@ Partial Class Form263
         '
         'CalendarColumn2
         '
-        Me.CalendarColumn2.HeaderText = "CalendarColumn2"
+        Me.CalendarColumn2.HeaderText = ""
         Me.CalendarColumn2.Name = "CalendarColumn2"
         '
         'ComboBox13
@@ -1850,27 +1850,27 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'Label52
@@ -1879,7 +1879,7 @@ Partial Class Form263
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 75
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "طريقة التسليم"
         '
         'ComboBox14
         '
@@ -1895,7 +1895,7 @@ Partial Class Form263
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 77
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'TextBox12
         '
@@ -1910,7 +1910,7 @@ Partial Class Form263
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 79
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'TextBox11
         '
@@ -1925,7 +1925,7 @@ Partial Class Form263
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 81
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label63
         '
@@ -1933,7 +1933,7 @@ Partial Class Form263
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 82
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'TextBox14
         '
@@ -1948,7 +1948,7 @@ Partial Class Form263
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 84
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label60
         '
@@ -1956,7 +1956,7 @@ Partial Class Form263
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 85
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'DateTimePicker3
         '
@@ -1978,7 +1978,7 @@ Partial Class Form263
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 88
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'TextBox13
         '
@@ -1993,7 +1993,7 @@ Partial Class Form263
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 90
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'Label64
         '
@@ -2001,126 +2001,126 @@ Partial Class Form263
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 91
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.HeaderText = ""
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'DataGridViewTextBoxColumn27
         '
-        Me.DataGridViewTextBoxColumn27.HeaderText = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.HeaderText = ""
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         '
         'DataGridViewTextBoxColumn28
         '
-        Me.DataGridViewTextBoxColumn28.HeaderText = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.HeaderText = ""
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         '
         'DataGridViewTextBoxColumn29
         '
-        Me.DataGridViewTextBoxColumn29.HeaderText = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.HeaderText = ""
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         '
         'DataGridViewTextBoxColumn30
         '
-        Me.DataGridViewTextBoxColumn30.HeaderText = "DataGridViewTextBoxColumn30"
+        Me.DataGridViewTextBoxColumn30.HeaderText = ""
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         '
         'DataGridViewTextBoxColumn31
         '
-        Me.DataGridViewTextBoxColumn31.HeaderText = "DataGridViewTextBoxColumn31"
+        Me.DataGridViewTextBoxColumn31.HeaderText = ""
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         '
         'DataGridViewTextBoxColumn32
         '
-        Me.DataGridViewTextBoxColumn32.HeaderText = "DataGridViewTextBoxColumn32"
+        Me.DataGridViewTextBoxColumn32.HeaderText = ""
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         '
         'DataGridViewTextBoxColumn33
         '
-        Me.DataGridViewTextBoxColumn33.HeaderText = "DataGridViewTextBoxColumn33"
+        Me.DataGridViewTextBoxColumn33.HeaderText = ""
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         '
         'DataGridViewTextBoxColumn34
         '
-        Me.DataGridViewTextBoxColumn34.HeaderText = "DataGridViewTextBoxColumn34"
+        Me.DataGridViewTextBoxColumn34.HeaderText = ""
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
         '
         'DataGridViewTextBoxColumn35
         '
-        Me.DataGridViewTextBoxColumn35.HeaderText = "DataGridViewTextBoxColumn35"
+        Me.DataGridViewTextBoxColumn35.HeaderText = ""
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
         '
         'DataGridViewTextBoxColumn36
         '
-        Me.DataGridViewTextBoxColumn36.HeaderText = "DataGridViewTextBoxColumn36"
+        Me.DataGridViewTextBoxColumn36.HeaderText = ""
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
         '
         'DataGridViewTextBoxColumn37
         '
-        Me.DataGridViewTextBoxColumn37.HeaderText = "DataGridViewTextBoxColumn37"
+        Me.DataGridViewTextBoxColumn37.HeaderText = ""
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
         '
         'DataGridViewTextBoxColumn38
         '
-        Me.DataGridViewTextBoxColumn38.HeaderText = "DataGridViewTextBoxColumn38"
+        Me.DataGridViewTextBoxColumn38.HeaderText = ""
         Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
         '
         'DataGridViewTextBoxColumn39
         '
-        Me.DataGridViewTextBoxColumn39.HeaderText = "DataGridViewTextBoxColumn39"
+        Me.DataGridViewTextBoxColumn39.HeaderText = ""
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         '
         'DataGridViewTextBoxColumn40
         '
-        Me.DataGridViewTextBoxColumn40.HeaderText = "DataGridViewTextBoxColumn40"
+        Me.DataGridViewTextBoxColumn40.HeaderText = ""
         Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
         '
         'DataGridViewTextBoxColumn41
         '
-        Me.DataGridViewTextBoxColumn41.HeaderText = "DataGridViewTextBoxColumn41"
+        Me.DataGridViewTextBoxColumn41.HeaderText = ""
         Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
         '
         'DataGridViewTextBoxColumn42
         '
-        Me.DataGridViewTextBoxColumn42.HeaderText = "DataGridViewTextBoxColumn42"
+        Me.DataGridViewTextBoxColumn42.HeaderText = ""
         Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'TextBox15
@@ -2136,7 +2136,7 @@ Partial Class Form263
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 93
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Label66
         '
@@ -2144,7 +2144,7 @@ Partial Class Form263
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 94
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'TextBox20
         '
@@ -2180,7 +2180,7 @@ Partial Class Form263
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 99
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "تحويل العملة"
         '
         'Label18
         '
@@ -2188,7 +2188,7 @@ Partial Class Form263
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 100
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Panel4
         '
@@ -2210,22 +2210,22 @@ Partial Class Form263
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'PictureBox2
@@ -2247,57 +2247,57 @@ Partial Class Form263
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = ""
         Me.ColumnHeader8.Width = 100
         '
         'ColumnHeader24
         '
-        Me.ColumnHeader24.Text = "ColumnHeader24"
+        Me.ColumnHeader24.Text = ""
         Me.ColumnHeader24.Width = 100
         '
         'ColumnHeader25
         '
-        Me.ColumnHeader25.Text = "ColumnHeader25"
+        Me.ColumnHeader25.Text = ""
         Me.ColumnHeader25.Width = 100
         '
         'ColumnHeader26
         '
-        Me.ColumnHeader26.Text = "ColumnHeader26"
+        Me.ColumnHeader26.Text = ""
         Me.ColumnHeader26.Width = 100
         '
         'ColumnHeader27
         '
-        Me.ColumnHeader27.Text = "ColumnHeader27"
+        Me.ColumnHeader27.Text = ""
         Me.ColumnHeader27.Width = 100
         '
         'ColumnHeader28
         '
-        Me.ColumnHeader28.Text = "ColumnHeader28"
+        Me.ColumnHeader28.Text = ""
         Me.ColumnHeader28.Width = 100
         '
         'ColumnHeader29
         '
-        Me.ColumnHeader29.Text = "ColumnHeader29"
+        Me.ColumnHeader29.Text = ""
         Me.ColumnHeader29.Width = 100
         '
         'ColumnHeader30
         '
-        Me.ColumnHeader30.Text = "ColumnHeader30"
+        Me.ColumnHeader30.Text = ""
         Me.ColumnHeader30.Width = 100
         '
         'Button10
@@ -2306,7 +2306,7 @@ Partial Class Form263
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 105
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "فواتير المرتجعات"
         '
         'TabControl1
         '
@@ -2332,7 +2332,7 @@ Partial Class Form263
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = "الدفع"
         '
         'TabControlPanel1
         '
@@ -2346,7 +2346,7 @@ Partial Class Form263
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "الفاتورة"
         '
         'Label68
         '
@@ -2354,7 +2354,7 @@ Partial Class Form263
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 107
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = "بطاقة الدفع الأولى"
         '
         'TextBox22
         '
@@ -2369,7 +2369,7 @@ Partial Class Form263
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 109
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'TextBox29
         '
@@ -2426,7 +2426,7 @@ Partial Class Form263
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 117
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = "بطاقة الدفع الثانية"
         '
         'Label70
         '
@@ -2434,7 +2434,7 @@ Partial Class Form263
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 118
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'Label77
         '
@@ -2442,7 +2442,7 @@ Partial Class Form263
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 119
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'TabControl2
         '
@@ -2474,7 +2474,7 @@ Partial Class Form263
         '
         Me.TabItem3.AttachedControl = Me.TabControlPanel3
         Me.TabItem3.Name = "TabItem3"
-        Me.TabItem3.Text = "TabItem3"
+        Me.TabItem3.Text = "التوصيل"
         '
         'TabControlPanel4
         '
@@ -2488,7 +2488,7 @@ Partial Class Form263
         '
         Me.TabItem4.AttachedControl = Me.TabControlPanel4
         Me.TabItem4.Name = "TabItem4"
-        Me.TabItem4.Text = "TabItem4"
+        Me.TabItem4.Text = "العميل"
         '
         'TabControlPanel5
         '
@@ -2502,7 +2502,7 @@ Partial Class Form263
         '
         Me.TabItem5.AttachedControl = Me.TabControlPanel5
         Me.TabItem5.Name = "TabItem5"
-        Me.TabItem5.Text = "TabItem5"
+        Me.TabItem5.Text = "الضريبة"
         '
         'TabControlPanel6
         '
@@ -2516,7 +2516,7 @@ Partial Class Form263
         '
         Me.TabItem6.AttachedControl = Me.TabControlPanel6
         Me.TabItem6.Name = "TabItem6"
-        Me.TabItem6.Text = "TabItem6"
+        Me.TabItem6.Text = "المندوب"
         '
         'TabControlPanel7
         '
@@ -2530,7 +2530,7 @@ Partial Class Form263
         '
         Me.TabItem7.AttachedControl = Me.TabControlPanel7
         Me.TabItem7.Name = "TabItem7"
-        Me.TabItem7.Text = "TabItem7"
+        Me.TabItem7.Text = "ملاحظات"
         '
         'Label3
         '
@@ -2538,7 +2538,7 @@ Partial Class Form263
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 121
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'Label78
         '
@@ -2554,7 +2554,7 @@ Partial Class Form263
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 123
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'TextBox32
         '
@@ -2569,7 +2569,7 @@ Partial Class Form263
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 125
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'TextBox19
         '
@@ -2584,7 +2584,7 @@ Partial Class Form263
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 127
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'TextBox31
         '
@@ -2599,7 +2599,7 @@ Partial Class Form263
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 129
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "رقم الجوال"
         '
         'Label84
         '
@@ -2615,7 +2615,7 @@ Partial Class Form263
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 131
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = ""
         '
         'Label82
         '
@@ -2631,7 +2631,7 @@ Partial Class Form263
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 133
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'Label85
         '
@@ -2639,7 +2639,7 @@ Partial Class Form263
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 134
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = ""
         '
         'Label86
         '
@@ -2707,7 +2707,7 @@ Partial Class Form263
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 143
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "بطاقة عضوية"
         '
         'Label90
         '
@@ -2715,7 +2715,7 @@ Partial Class Form263
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 144
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = "حساب الباقي النقدي"
         '
         'ComboBox18
         '
@@ -2731,7 +2731,7 @@ Partial Class Form263
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox1.TabIndex = 146
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "القائمة"
         Me.GroupBox1.Visible = False
         '
         'Button15
@@ -2740,7 +2740,7 @@ Partial Class Form263
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 0
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "إغلاق"
         '
         'ListView6
         '
@@ -2754,27 +2754,27 @@ Partial Class Form263
         '
         'ColumnHeader48
         '
-        Me.ColumnHeader48.Text = "ColumnHeader48"
+        Me.ColumnHeader48.Text = ""
         Me.ColumnHeader48.Width = 100
         '
         'ColumnHeader49
         '
-        Me.ColumnHeader49.Text = "ColumnHeader49"
+        Me.ColumnHeader49.Text = ""
         Me.ColumnHeader49.Width = 100
         '
         'ColumnHeader50
         '
-        Me.ColumnHeader50.Text = "ColumnHeader50"
+        Me.ColumnHeader50.Text = ""
         Me.ColumnHeader50.Width = 100
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = "ColumnHeader51"
+        Me.ColumnHeader51.Text = ""
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
         '
-        Me.ColumnHeader31.Text = "ColumnHeader31"
+        Me.ColumnHeader31.Text = ""
         Me.ColumnHeader31.Width = 100
         '
         'Label91
@@ -2799,7 +2799,7 @@ Partial Class Form263
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 150
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "حفظ طلب شراء"
         '
         'Button12
         '
@@ -2807,7 +2807,7 @@ Partial Class Form263
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 151
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "حفظ طلب الشراء"
         '
         'Label93
         '
@@ -2815,7 +2815,7 @@ Partial Class Form263
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 152
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'ListView5
         '
@@ -2830,17 +2830,17 @@ Partial Class Form263
         '
         'ColumnHeader32
         '
-        Me.ColumnHeader32.Text = "ColumnHeader32"
+        Me.ColumnHeader32.Text = ""
         Me.ColumnHeader32.Width = 100
         '
         'ColumnHeader33
         '
-        Me.ColumnHeader33.Text = "ColumnHeader33"
+        Me.ColumnHeader33.Text = ""
         Me.ColumnHeader33.Width = 100
         '
         'ColumnHeader35
         '
-        Me.ColumnHeader35.Text = "ColumnHeader35"
+        Me.ColumnHeader35.Text = ""
         Me.ColumnHeader35.Width = 100
         '
         'CheckBox6
@@ -2849,7 +2849,7 @@ Partial Class Form263
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 154
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = ""
         '
         'Panel3
         '
@@ -2874,7 +2874,7 @@ Partial Class Form263
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'DataGridView2
         '
@@ -2888,92 +2888,92 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = "DataGridViewTextBoxColumn43"
+        Me.DataGridViewTextBoxColumn43.HeaderText = ""
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = "DataGridViewTextBoxColumn44"
+        Me.DataGridViewTextBoxColumn44.HeaderText = ""
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = "DataGridViewTextBoxColumn45"
+        Me.DataGridViewTextBoxColumn45.HeaderText = ""
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = "DataGridViewTextBoxColumn46"
+        Me.DataGridViewTextBoxColumn46.HeaderText = ""
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = "DataGridViewTextBoxColumn47"
+        Me.DataGridViewTextBoxColumn47.HeaderText = ""
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'Column53
         '
-        Me.Column53.HeaderText = "Column53"
+        Me.Column53.HeaderText = ""
         Me.Column53.Name = "Column53"
         '
         'Column54
         '
-        Me.Column54.HeaderText = "Column54"
+        Me.Column54.HeaderText = "رمز المادة"
         Me.Column54.Name = "Column54"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = "اسم المادة"
         Me.Column30.Name = "Column30"
         '
         'Column50
         '
-        Me.Column50.HeaderText = "Column50"
+        Me.Column50.HeaderText = "اللون"
         Me.Column50.Name = "Column50"
         '
         'Column51
         '
-        Me.Column51.HeaderText = "Column51"
+        Me.Column51.HeaderText = "المصدر"
         Me.Column51.Name = "Column51"
         '
         'Column52
         '
-        Me.Column52.HeaderText = "Column52"
+        Me.Column52.HeaderText = "الوصف"
         Me.Column52.Name = "Column52"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "Column31"
+        Me.Column31.HeaderText = "الوحدة"
         Me.Column31.Name = "Column31"
         '
         'Column33
         '
-        Me.Column33.HeaderText = "Column33"
+        Me.Column33.HeaderText = "باركود 2"
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "Column34"
+        Me.Column34.HeaderText = "وحدة 2"
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "Column35"
+        Me.Column35.HeaderText = "باركود 3"
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "Column36"
+        Me.Column36.HeaderText = "وحدة 3"
         Me.Column36.Name = "Column36"
         '
         'Column37
         '
-        Me.Column37.HeaderText = "Column37"
+        Me.Column37.HeaderText = "الكمية الحالية"
         Me.Column37.Name = "Column37"
         '
         'Column38
         '
-        Me.Column38.HeaderText = "Column38"
+        Me.Column38.HeaderText = "سعر الجملة"
         Me.Column38.Name = "Column38"
         '
         'Label44
@@ -2982,7 +2982,7 @@ Partial Class Form263
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 157
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Button3
         '
@@ -2990,7 +2990,7 @@ Partial Class Form263
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 158
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "بطاقة المادة"
         '
         'Label10
         '
@@ -2998,7 +2998,7 @@ Partial Class Form263
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 159
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label31
         '
@@ -3014,7 +3014,7 @@ Partial Class Form263
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 161
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'Label175
         '
@@ -3022,7 +3022,7 @@ Partial Class Form263
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 162
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'ComboBox5
         '
@@ -3037,7 +3037,7 @@ Partial Class Form263
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 164
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Label24
         '
@@ -3045,7 +3045,7 @@ Partial Class Form263
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 165
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label74
         '
@@ -3053,7 +3053,7 @@ Partial Class Form263
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 166
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Button1
         '
@@ -3061,7 +3061,7 @@ Partial Class Form263
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 167
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'Label40
         '
@@ -3069,7 +3069,7 @@ Partial Class Form263
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 168
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'Label94
         '
@@ -3077,7 +3077,7 @@ Partial Class Form263
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 169
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = "المندوب"
         '
         'TextBox28
         '
@@ -3100,46 +3100,46 @@ Partial Class Form263
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 172
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Column39
         '
-        Me.Column39.HeaderText = "Column39"
+        Me.Column39.HeaderText = "سعر 1/2 الجملة"
         Me.Column39.Name = "Column39"
         '
         'Column40
         '
-        Me.Column40.HeaderText = "Column40"
+        Me.Column40.HeaderText = "سعر الموزع"
         Me.Column40.Name = "Column40"
         '
         'Column41
         '
-        Me.Column41.HeaderText = "Column41"
+        Me.Column41.HeaderText = "سعر التصدير"
         Me.Column41.Name = "Column41"
         '
         'Column42
         '
-        Me.Column42.HeaderText = "Column42"
+        Me.Column42.HeaderText = "سعر المفرق"
         Me.Column42.Name = "Column42"
         '
         'Column45
         '
-        Me.Column45.HeaderText = "Column45"
+        Me.Column45.HeaderText = "سعر المستهلك"
         Me.Column45.Name = "Column45"
         '
         'Column46
         '
-        Me.Column46.HeaderText = "Column46"
+        Me.Column46.HeaderText = "الوسطي"
         Me.Column46.Name = "Column46"
         '
         'Column47
         '
-        Me.Column47.HeaderText = "Column47"
+        Me.Column47.HeaderText = "آخر شراء"
         Me.Column47.Name = "Column47"
         '
         'Column48
         '
-        Me.Column48.HeaderText = "Column48"
+        Me.Column48.HeaderText = "آخر بيع"
         Me.Column48.Name = "Column48"
         '
         'TextBox30
@@ -3204,7 +3204,7 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn48
         '
-        Me.DataGridViewTextBoxColumn48.HeaderText = "DataGridViewTextBoxColumn48"
+        Me.DataGridViewTextBoxColumn48.HeaderText = ""
         Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
         '
         'PictureBox3
@@ -3220,7 +3220,7 @@ Partial Class Form263
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 182
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = ""
         '
         'PictureBox4
         '
@@ -3242,7 +3242,7 @@ Partial Class Form263
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 185
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "تقريب"
         '
         'PictureBox6
         '
@@ -3257,7 +3257,7 @@ Partial Class Form263
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 187
-        Me.Label107.Text = "Label107"
+        Me.Label107.Text = ""
         '
         'Label26
         '
@@ -3273,7 +3273,7 @@ Partial Class Form263
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 189
-        Me.Label104.Text = "Label104"
+        Me.Label104.Text = ""
         '
         'TextBox40
         '
@@ -3316,7 +3316,7 @@ Partial Class Form263
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 195
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "اسم الحساب"
         '
         'TextBox44
         '
@@ -3331,7 +3331,7 @@ Partial Class Form263
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 197
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "رقم الجوال"
         '
         'TextBox43
         '
@@ -3346,7 +3346,7 @@ Partial Class Form263
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 199
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = "مدير العملاء"
         '
         'PictureBox9
         '
@@ -3376,7 +3376,7 @@ Partial Class Form263
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
         Me.GroupPanel1.TabIndex = 203
-        Me.GroupPanel1.Text = "GroupPanel1"
+        Me.GroupPanel1.Text = "خيارات"
         Me.GroupPanel1.Visible = False
         '
         'ButtonX1
@@ -3385,7 +3385,7 @@ Partial Class Form263
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "إغلاق"
         '
         'ComboBox23
         '
@@ -3407,7 +3407,7 @@ Partial Class Form263
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
         Me.Label110.TabIndex = 206
-        Me.Label110.Text = "Label110"
+        Me.Label110.Text = ""
         '
         'TextBox48
         '
@@ -3433,7 +3433,7 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn49
         '
-        Me.DataGridViewTextBoxColumn49.HeaderText = "DataGridViewTextBoxColumn49"
+        Me.DataGridViewTextBoxColumn49.HeaderText = ""
         Me.DataGridViewTextBoxColumn49.Name = "DataGridViewTextBoxColumn49"
         '
         'ListView7
@@ -3449,42 +3449,42 @@ Partial Class Form263
         '
         'ColumnHeader34
         '
-        Me.ColumnHeader34.Text = "ColumnHeader34"
+        Me.ColumnHeader34.Text = ""
         Me.ColumnHeader34.Width = 100
         '
         'ColumnHeader36
         '
-        Me.ColumnHeader36.Text = "ColumnHeader36"
+        Me.ColumnHeader36.Text = ""
         Me.ColumnHeader36.Width = 100
         '
         'ColumnHeader37
         '
-        Me.ColumnHeader37.Text = "ColumnHeader37"
+        Me.ColumnHeader37.Text = ""
         Me.ColumnHeader37.Width = 100
         '
         'ColumnHeader38
         '
-        Me.ColumnHeader38.Text = "ColumnHeader38"
+        Me.ColumnHeader38.Text = ""
         Me.ColumnHeader38.Width = 100
         '
         'ColumnHeader39
         '
-        Me.ColumnHeader39.Text = "ColumnHeader39"
+        Me.ColumnHeader39.Text = ""
         Me.ColumnHeader39.Width = 100
         '
         'ColumnHeader40
         '
-        Me.ColumnHeader40.Text = "ColumnHeader40"
+        Me.ColumnHeader40.Text = ""
         Me.ColumnHeader40.Width = 100
         '
         'ColumnHeader41
         '
-        Me.ColumnHeader41.Text = "ColumnHeader41"
+        Me.ColumnHeader41.Text = ""
         Me.ColumnHeader41.Width = 100
         '
         'ColumnHeader42
         '
-        Me.ColumnHeader42.Text = "ColumnHeader42"
+        Me.ColumnHeader42.Text = ""
         Me.ColumnHeader42.Width = 100
         '
         'DateTimePicker1
@@ -3508,7 +3508,7 @@ Partial Class Form263
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 213
-        Me.Label217.Text = "Label217"
+        Me.Label217.Text = "تاريخ الفاتورة"
         '
         'Label55
         '
@@ -3516,7 +3516,7 @@ Partial Class Form263
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 214
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox19
         '
@@ -3538,7 +3538,7 @@ Partial Class Form263
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 217
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'ToolStrip1
         '
@@ -3551,22 +3551,22 @@ Partial Class Form263
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStrip2
         '
@@ -3579,17 +3579,17 @@ Partial Class Form263
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -3599,47 +3599,47 @@ Partial Class Form263
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = "تعديل فاتورة"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "سند قبض"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "تذكير"
         '
         'ToolStripButton12
         '
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "ToolStripButton12"
+        Me.ToolStripButton12.Text = "تحديث الأسعار"
         '
         'ToolStripComboBox1
         '
@@ -3666,7 +3666,7 @@ Partial Class Form263
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 222
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'RadioButton1
         '
@@ -3674,7 +3674,7 @@ Partial Class Form263
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 223
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "آجل"
         '
         'Label35
         '
@@ -3682,7 +3682,7 @@ Partial Class Form263
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 224
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label101
         '
@@ -3690,7 +3690,7 @@ Partial Class Form263
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 225
-        Me.Label101.Text = "Label101"
+        Me.Label101.Text = ""
         '
         'Label97
         '
@@ -3698,7 +3698,7 @@ Partial Class Form263
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 226
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = ""
         '
         'Label103
         '
@@ -3706,7 +3706,7 @@ Partial Class Form263
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 227
-        Me.Label103.Text = "Label103"
+        Me.Label103.Text = ""
         '
         'ListBox3
         '
@@ -3721,7 +3721,7 @@ Partial Class Form263
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 229
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "بحث"
         '
         'ProgressBar1
         '
@@ -3739,37 +3739,37 @@ Partial Class Form263
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "جملة"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "1/2 جملة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "موزع"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "تصدير"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "مفرق"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "مستهلك"
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = "رصيد الكمية"
         '
         'ToolStripSeparator1
         '
@@ -3803,7 +3803,7 @@ Partial Class Form263
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 234
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = ""
         '
         'Button20
         '
@@ -3811,7 +3811,7 @@ Partial Class Form263
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 235
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = ""
         '
         'Button19
         '
@@ -3819,7 +3819,7 @@ Partial Class Form263
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 236
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = ""
         '
         'Button18
         '
@@ -3827,26 +3827,26 @@ Partial Class Form263
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 237
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = ""
         '
         'DataGridViewTextBoxColumn50
         '
-        Me.DataGridViewTextBoxColumn50.HeaderText = "DataGridViewTextBoxColumn50"
+        Me.DataGridViewTextBoxColumn50.HeaderText = ""
         Me.DataGridViewTextBoxColumn50.Name = "DataGridViewTextBoxColumn50"
         '
         'DataGridViewTextBoxColumn51
         '
-        Me.DataGridViewTextBoxColumn51.HeaderText = "DataGridViewTextBoxColumn51"
+        Me.DataGridViewTextBoxColumn51.HeaderText = ""
         Me.DataGridViewTextBoxColumn51.Name = "DataGridViewTextBoxColumn51"
         '
         'DataGridViewTextBoxColumn52
         '
-        Me.DataGridViewTextBoxColumn52.HeaderText = "DataGridViewTextBoxColumn52"
+        Me.DataGridViewTextBoxColumn52.HeaderText = ""
         Me.DataGridViewTextBoxColumn52.Name = "DataGridViewTextBoxColumn52"
         '
         'DataGridViewTextBoxColumn53
         '
-        Me.DataGridViewTextBoxColumn53.HeaderText = "DataGridViewTextBoxColumn53"
+        Me.DataGridViewTextBoxColumn53.HeaderText = ""
         Me.DataGridViewTextBoxColumn53.Name = "DataGridViewTextBoxColumn53"
         '
         'Label69
@@ -3867,22 +3867,22 @@ Partial Class Form263
         '
         'DataGridViewTextBoxColumn54
         '
-        Me.DataGridViewTextBoxColumn54.HeaderText = "DataGridViewTextBoxColumn54"
+        Me.DataGridViewTextBoxColumn54.HeaderText = ""
         Me.DataGridViewTextBoxColumn54.Name = "DataGridViewTextBoxColumn54"
         '
         'DataGridViewTextBoxColumn55
         '
-        Me.DataGridViewTextBoxColumn55.HeaderText = "DataGridViewTextBoxColumn55"
+        Me.DataGridViewTextBoxColumn55.HeaderText = ""
         Me.DataGridViewTextBoxColumn55.Name = "DataGridViewTextBoxColumn55"
         '
         'DataGridViewTextBoxColumn56
         '
-        Me.DataGridViewTextBoxColumn56.HeaderText = "DataGridViewTextBoxColumn56"
+        Me.DataGridViewTextBoxColumn56.HeaderText = ""
         Me.DataGridViewTextBoxColumn56.Name = "DataGridViewTextBoxColumn56"
         '
         'DataGridViewTextBoxColumn57
         '
-        Me.DataGridViewTextBoxColumn57.HeaderText = "DataGridViewTextBoxColumn57"
+        Me.DataGridViewTextBoxColumn57.HeaderText = ""
         Me.DataGridViewTextBoxColumn57.Name = "DataGridViewTextBoxColumn57"
         '
         'Panel5
@@ -3900,7 +3900,7 @@ Partial Class Form263
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 0
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "حسب الأرقام"
         '
         'RadioButton2
         '
@@ -3908,7 +3908,7 @@ Partial Class Form263
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "حسب الفرع"
         '
         'Panel6
         '
@@ -3926,7 +3926,7 @@ Partial Class Form263
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -3934,7 +3934,7 @@ Partial Class Form263
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'RadioButton6
         '
@@ -3942,7 +3942,7 @@ Partial Class Form263
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'ToolTip1
         '

@@ -610,7 +610,7 @@ Partial Class form253
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 4
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "خصم بالقيمة"
         '
         'ListView2
         '
@@ -635,7 +635,7 @@ Partial Class form253
         '
         'ColumnHeader42
         '
-        Me.ColumnHeader42.Text = "ColumnHeader42"
+        Me.ColumnHeader42.Text = ""
         Me.ColumnHeader42.Width = 100
         '
         'ComboBox19
@@ -651,7 +651,7 @@ Partial Class form253
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 8
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "آجل"
         '
         'Label25
         '
@@ -673,222 +673,222 @@ Partial Class form253
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الفرع"
         Me.Column18.Name = "Column18"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = ""
         Me.Column26.Name = "Column26"
         '
         'Column27
         '
-        Me.Column27.HeaderText = "Column27"
+        Me.Column27.HeaderText = "أدنى سعر بيع"
         Me.Column27.Name = "Column27"
         '
         'Column28
         '
-        Me.Column28.HeaderText = "Column28"
+        Me.Column28.HeaderText = "معامل التحويل"
         Me.Column28.Name = "Column28"
         '
         'Column60
         '
-        Me.Column60.HeaderText = "Column60"
+        Me.Column60.HeaderText = ""
         Me.Column60.Name = "Column60"
         '
         'Column62
         '
-        Me.Column62.HeaderText = "Column62"
+        Me.Column62.HeaderText = "نوع العمولة"
         Me.Column62.Name = "Column62"
         '
         'Column68
         '
-        Me.Column68.HeaderText = "Column68"
+        Me.Column68.HeaderText = "نوع العمولة 2"
         Me.Column68.Name = "Column68"
         '
         'Column69
         '
-        Me.Column69.HeaderText = "Column69"
+        Me.Column69.HeaderText = "نسبة إضافية"
         Me.Column69.Name = "Column69"
         '
         'Column63
         '
-        Me.Column63.HeaderText = "Column63"
+        Me.Column63.HeaderText = "عمولة الوحدة"
         Me.Column63.Name = "Column63"
         '
         'Column64
         '
-        Me.Column64.HeaderText = "Column64"
+        Me.Column64.HeaderText = "عمولة السطر"
         Me.Column64.Name = "Column64"
         '
         'Column65
         '
-        Me.Column65.HeaderText = "Column65"
+        Me.Column65.HeaderText = "نسبة العمولة"
         Me.Column65.Name = "Column65"
         '
         'Column66
         '
-        Me.Column66.HeaderText = "Column66"
+        Me.Column66.HeaderText = "عمولة الوحدة 2"
         Me.Column66.Name = "Column66"
         '
         'Column67
         '
-        Me.Column67.HeaderText = "Column67"
+        Me.Column67.HeaderText = "عمولة السطر 2"
         Me.Column67.Name = "Column67"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column29
         '
-        Me.Column29.HeaderText = "Column29"
+        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column55
         '
-        Me.Column55.HeaderText = "Column55"
+        Me.Column55.HeaderText = "نوع الضريبة"
         Me.Column55.Name = "Column55"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "الإجمالي"
         Me.Column9.Name = "Column9"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column44
         '
-        Me.Column44.HeaderText = "Column44"
+        Me.Column44.HeaderText = "بعد الضريبة"
         Me.Column44.Name = "Column44"
         '
         'Column43
         '
-        Me.Column43.HeaderText = "Column43"
+        Me.Column43.HeaderText = ""
         Me.Column43.Name = "Column43"
         '
         'Column49
         '
-        Me.Column49.HeaderText = "Column49"
+        Me.Column49.HeaderText = ""
         Me.Column49.Name = "Column49"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column56
         '
-        Me.Column56.HeaderText = "Column56"
+        Me.Column56.HeaderText = ""
         Me.Column56.Name = "Column56"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column61
         '
-        Me.Column61.HeaderText = "Column61"
+        Me.Column61.HeaderText = ""
         Me.Column61.Name = "Column61"
         '
         'Column57
         '
-        Me.Column57.HeaderText = "Column57"
+        Me.Column57.HeaderText = ""
         Me.Column57.Name = "Column57"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = "البطاقة"
         Me.Column24.Name = "Column24"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "تاريخ الصلاحية"
         Me.Column17.Name = "Column17"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = ""
         Me.Column25.Name = "Column25"
         '
         'ComboBox1
@@ -920,7 +920,7 @@ Partial Class form253
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 14
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "رقم المستند"
         '
         'TextBox7
         '
@@ -935,7 +935,7 @@ Partial Class form253
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 16
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label22
         '
@@ -951,7 +951,7 @@ Partial Class form253
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 18
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label19
         '
@@ -959,7 +959,7 @@ Partial Class form253
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 19
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label8
         '
@@ -967,7 +967,7 @@ Partial Class form253
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 20
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label7
         '
@@ -975,7 +975,7 @@ Partial Class form253
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 21
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'Label6
         '
@@ -983,7 +983,7 @@ Partial Class form253
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 22
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label5
         '
@@ -991,7 +991,7 @@ Partial Class form253
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 23
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox2
         '
@@ -1006,7 +1006,7 @@ Partial Class form253
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 25
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'TextBox8
         '
@@ -1021,7 +1021,7 @@ Partial Class form253
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 27
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "أجور النقل"
         '
         'ComboBox2
         '
@@ -1051,7 +1051,7 @@ Partial Class form253
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 31
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label1
         '
@@ -1059,7 +1059,7 @@ Partial Class form253
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 32
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'Label48
         '
@@ -1075,7 +1075,7 @@ Partial Class form253
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 34
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'DomainUpDown1
         '
@@ -1091,7 +1091,7 @@ Partial Class form253
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 36
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'ComboBox4
         '
@@ -1106,7 +1106,7 @@ Partial Class form253
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 38
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'ListBox13
         '
@@ -1135,7 +1135,7 @@ Partial Class form253
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 42
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = "نسبة الخصم"
         '
         'Label126
         '
@@ -1143,7 +1143,7 @@ Partial Class form253
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 43
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "مركز الكلفة"
         '
         'ComboBox7
         '
@@ -1173,7 +1173,7 @@ Partial Class form253
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 47
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'TextBox11
         '
@@ -1188,7 +1188,7 @@ Partial Class form253
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 49
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label63
         '
@@ -1196,7 +1196,7 @@ Partial Class form253
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 50
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'TextBox14
         '
@@ -1211,7 +1211,7 @@ Partial Class form253
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 52
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label60
         '
@@ -1219,7 +1219,7 @@ Partial Class form253
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 53
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'DateTimePicker3
         '
@@ -1241,7 +1241,7 @@ Partial Class form253
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 56
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'TextBox13
         '
@@ -1256,7 +1256,7 @@ Partial Class form253
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 58
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'Label64
         '
@@ -1264,126 +1264,126 @@ Partial Class form253
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 59
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.HeaderText = ""
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'DataGridViewTextBoxColumn27
         '
-        Me.DataGridViewTextBoxColumn27.HeaderText = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.HeaderText = ""
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         '
         'DataGridViewTextBoxColumn28
         '
-        Me.DataGridViewTextBoxColumn28.HeaderText = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.HeaderText = ""
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         '
         'DataGridViewTextBoxColumn29
         '
-        Me.DataGridViewTextBoxColumn29.HeaderText = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.HeaderText = ""
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         '
         'DataGridViewTextBoxColumn30
         '
-        Me.DataGridViewTextBoxColumn30.HeaderText = "DataGridViewTextBoxColumn30"
+        Me.DataGridViewTextBoxColumn30.HeaderText = ""
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         '
         'DataGridViewTextBoxColumn31
         '
-        Me.DataGridViewTextBoxColumn31.HeaderText = "DataGridViewTextBoxColumn31"
+        Me.DataGridViewTextBoxColumn31.HeaderText = ""
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         '
         'DataGridViewTextBoxColumn32
         '
-        Me.DataGridViewTextBoxColumn32.HeaderText = "DataGridViewTextBoxColumn32"
+        Me.DataGridViewTextBoxColumn32.HeaderText = ""
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         '
         'DataGridViewTextBoxColumn33
         '
-        Me.DataGridViewTextBoxColumn33.HeaderText = "DataGridViewTextBoxColumn33"
+        Me.DataGridViewTextBoxColumn33.HeaderText = ""
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         '
         'DataGridViewTextBoxColumn34
         '
-        Me.DataGridViewTextBoxColumn34.HeaderText = "DataGridViewTextBoxColumn34"
+        Me.DataGridViewTextBoxColumn34.HeaderText = ""
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
         '
         'DataGridViewTextBoxColumn35
         '
-        Me.DataGridViewTextBoxColumn35.HeaderText = "DataGridViewTextBoxColumn35"
+        Me.DataGridViewTextBoxColumn35.HeaderText = ""
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
         '
         'DataGridViewTextBoxColumn36
         '
-        Me.DataGridViewTextBoxColumn36.HeaderText = "DataGridViewTextBoxColumn36"
+        Me.DataGridViewTextBoxColumn36.HeaderText = ""
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
         '
         'DataGridViewTextBoxColumn37
         '
-        Me.DataGridViewTextBoxColumn37.HeaderText = "DataGridViewTextBoxColumn37"
+        Me.DataGridViewTextBoxColumn37.HeaderText = ""
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
         '
         'DataGridViewTextBoxColumn38
         '
-        Me.DataGridViewTextBoxColumn38.HeaderText = "DataGridViewTextBoxColumn38"
+        Me.DataGridViewTextBoxColumn38.HeaderText = ""
         Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
         '
         'DataGridViewTextBoxColumn39
         '
-        Me.DataGridViewTextBoxColumn39.HeaderText = "DataGridViewTextBoxColumn39"
+        Me.DataGridViewTextBoxColumn39.HeaderText = ""
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         '
         'DataGridViewTextBoxColumn40
         '
-        Me.DataGridViewTextBoxColumn40.HeaderText = "DataGridViewTextBoxColumn40"
+        Me.DataGridViewTextBoxColumn40.HeaderText = ""
         Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
         '
         'DataGridViewTextBoxColumn41
         '
-        Me.DataGridViewTextBoxColumn41.HeaderText = "DataGridViewTextBoxColumn41"
+        Me.DataGridViewTextBoxColumn41.HeaderText = ""
         Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
         '
         'DataGridViewTextBoxColumn42
         '
-        Me.DataGridViewTextBoxColumn42.HeaderText = "DataGridViewTextBoxColumn42"
+        Me.DataGridViewTextBoxColumn42.HeaderText = ""
         Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'TextBox15
@@ -1399,7 +1399,7 @@ Partial Class form253
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 61
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Label66
         '
@@ -1407,7 +1407,7 @@ Partial Class form253
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 62
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'TextBox20
         '
@@ -1443,7 +1443,7 @@ Partial Class form253
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 67
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "تحويل العملة"
         '
         'Label18
         '
@@ -1451,7 +1451,7 @@ Partial Class form253
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 68
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Panel4
         '
@@ -1473,22 +1473,22 @@ Partial Class form253
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'Label99
@@ -1532,57 +1532,57 @@ Partial Class form253
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = ""
         Me.ColumnHeader8.Width = 100
         '
         'ColumnHeader24
         '
-        Me.ColumnHeader24.Text = "ColumnHeader24"
+        Me.ColumnHeader24.Text = ""
         Me.ColumnHeader24.Width = 100
         '
         'ColumnHeader25
         '
-        Me.ColumnHeader25.Text = "ColumnHeader25"
+        Me.ColumnHeader25.Text = ""
         Me.ColumnHeader25.Width = 100
         '
         'ColumnHeader26
         '
-        Me.ColumnHeader26.Text = "ColumnHeader26"
+        Me.ColumnHeader26.Text = ""
         Me.ColumnHeader26.Width = 100
         '
         'ColumnHeader27
         '
-        Me.ColumnHeader27.Text = "ColumnHeader27"
+        Me.ColumnHeader27.Text = ""
         Me.ColumnHeader27.Width = 100
         '
         'ColumnHeader28
         '
-        Me.ColumnHeader28.Text = "ColumnHeader28"
+        Me.ColumnHeader28.Text = ""
         Me.ColumnHeader28.Width = 100
         '
         'ColumnHeader29
         '
-        Me.ColumnHeader29.Text = "ColumnHeader29"
+        Me.ColumnHeader29.Text = ""
         Me.ColumnHeader29.Width = 100
         '
         'ColumnHeader30
         '
-        Me.ColumnHeader30.Text = "ColumnHeader30"
+        Me.ColumnHeader30.Text = ""
         Me.ColumnHeader30.Width = 100
         '
         'Button10
@@ -1591,7 +1591,7 @@ Partial Class form253
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 76
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "فواتير المرتجعات"
         '
         'TabControl1
         '
@@ -1617,7 +1617,7 @@ Partial Class form253
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = "الدفع"
         '
         'TabControlPanel1
         '
@@ -1631,7 +1631,7 @@ Partial Class form253
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "الفاتورة"
         '
         'Label68
         '
@@ -1639,7 +1639,7 @@ Partial Class form253
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 78
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = "بطاقة الدفع الأولى"
         '
         'TextBox22
         '
@@ -1654,7 +1654,7 @@ Partial Class form253
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 80
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'TextBox29
         '
@@ -1711,7 +1711,7 @@ Partial Class form253
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 88
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = "بطاقة الدفع الثانية"
         '
         'Label70
         '
@@ -1719,7 +1719,7 @@ Partial Class form253
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 89
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'Label77
         '
@@ -1727,7 +1727,7 @@ Partial Class form253
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 90
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'TabControl2
         '
@@ -1759,7 +1759,7 @@ Partial Class form253
         '
         Me.TabItem3.AttachedControl = Me.TabControlPanel3
         Me.TabItem3.Name = "TabItem3"
-        Me.TabItem3.Text = "TabItem3"
+        Me.TabItem3.Text = "التوصيل"
         '
         'TabControlPanel4
         '
@@ -1773,7 +1773,7 @@ Partial Class form253
         '
         Me.TabItem4.AttachedControl = Me.TabControlPanel4
         Me.TabItem4.Name = "TabItem4"
-        Me.TabItem4.Text = "TabItem4"
+        Me.TabItem4.Text = "العميل"
         '
         'TabControlPanel5
         '
@@ -1787,7 +1787,7 @@ Partial Class form253
         '
         Me.TabItem5.AttachedControl = Me.TabControlPanel5
         Me.TabItem5.Name = "TabItem5"
-        Me.TabItem5.Text = "TabItem5"
+        Me.TabItem5.Text = "الضريبة"
         '
         'TabControlPanel6
         '
@@ -1801,7 +1801,7 @@ Partial Class form253
         '
         Me.TabItem6.AttachedControl = Me.TabControlPanel6
         Me.TabItem6.Name = "TabItem6"
-        Me.TabItem6.Text = "TabItem6"
+        Me.TabItem6.Text = "المندوب"
         '
         'TabControlPanel7
         '
@@ -1815,7 +1815,7 @@ Partial Class form253
         '
         Me.TabItem7.AttachedControl = Me.TabControlPanel7
         Me.TabItem7.Name = "TabItem7"
-        Me.TabItem7.Text = "TabItem7"
+        Me.TabItem7.Text = "ملاحظات"
         '
         'Label3
         '
@@ -1823,7 +1823,7 @@ Partial Class form253
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 92
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'Label78
         '
@@ -1839,7 +1839,7 @@ Partial Class form253
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 94
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'TextBox32
         '
@@ -1854,7 +1854,7 @@ Partial Class form253
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 96
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'TextBox19
         '
@@ -1869,7 +1869,7 @@ Partial Class form253
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 98
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'TextBox31
         '
@@ -1884,7 +1884,7 @@ Partial Class form253
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 100
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "رقم الجوال"
         '
         'Label84
         '
@@ -1900,7 +1900,7 @@ Partial Class form253
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 102
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = ""
         '
         'Label82
         '
@@ -1916,7 +1916,7 @@ Partial Class form253
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 104
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'Label85
         '
@@ -1924,7 +1924,7 @@ Partial Class form253
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 105
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = ""
         '
         'Label86
         '
@@ -1992,7 +1992,7 @@ Partial Class form253
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 114
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "بطاقة عضوية"
         '
         'Label90
         '
@@ -2000,7 +2000,7 @@ Partial Class form253
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 115
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = "حساب الباقي النقدي"
         '
         'ComboBox18
         '
@@ -2016,7 +2016,7 @@ Partial Class form253
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox1.TabIndex = 117
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = "القائمة"
         Me.GroupBox1.Visible = False
         '
         'Button15
@@ -2025,7 +2025,7 @@ Partial Class form253
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 0
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "إغلاق"
         '
         'ListView6
         '
@@ -2039,27 +2039,27 @@ Partial Class form253
         '
         'ColumnHeader48
         '
-        Me.ColumnHeader48.Text = "ColumnHeader48"
+        Me.ColumnHeader48.Text = ""
         Me.ColumnHeader48.Width = 100
         '
         'ColumnHeader49
         '
-        Me.ColumnHeader49.Text = "ColumnHeader49"
+        Me.ColumnHeader49.Text = ""
         Me.ColumnHeader49.Width = 100
         '
         'ColumnHeader50
         '
-        Me.ColumnHeader50.Text = "ColumnHeader50"
+        Me.ColumnHeader50.Text = ""
         Me.ColumnHeader50.Width = 100
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = "ColumnHeader51"
+        Me.ColumnHeader51.Text = ""
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
         '
-        Me.ColumnHeader31.Text = "ColumnHeader31"
+        Me.ColumnHeader31.Text = ""
         Me.ColumnHeader31.Width = 100
         '
         'Label91
@@ -2084,7 +2084,7 @@ Partial Class form253
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 121
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "حفظ طلب شراء"
         '
         'Button12
         '
@@ -2092,7 +2092,7 @@ Partial Class form253
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 122
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "حفظ طلب الشراء"
         '
         'Label93
         '
@@ -2100,7 +2100,7 @@ Partial Class form253
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 123
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'ListView5
         '
@@ -2115,62 +2115,62 @@ Partial Class form253
         '
         'ColumnHeader32
         '
-        Me.ColumnHeader32.Text = "ColumnHeader32"
+        Me.ColumnHeader32.Text = ""
         Me.ColumnHeader32.Width = 100
         '
         'ColumnHeader33
         '
-        Me.ColumnHeader33.Text = "ColumnHeader33"
+        Me.ColumnHeader33.Text = ""
         Me.ColumnHeader33.Width = 100
         '
         'ColumnHeader35
         '
-        Me.ColumnHeader35.Text = "ColumnHeader35"
+        Me.ColumnHeader35.Text = ""
         Me.ColumnHeader35.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = ""
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = ""
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = ""
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'CheckBox6
@@ -2179,7 +2179,7 @@ Partial Class form253
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 125
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = ""
         '
         'Panel3
         '
@@ -2196,7 +2196,7 @@ Partial Class form253
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'DataGridView2
         '
@@ -2210,132 +2210,132 @@ Partial Class form253
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = "DataGridViewTextBoxColumn43"
+        Me.DataGridViewTextBoxColumn43.HeaderText = ""
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = "DataGridViewTextBoxColumn44"
+        Me.DataGridViewTextBoxColumn44.HeaderText = ""
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = "DataGridViewTextBoxColumn45"
+        Me.DataGridViewTextBoxColumn45.HeaderText = ""
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = "DataGridViewTextBoxColumn46"
+        Me.DataGridViewTextBoxColumn46.HeaderText = ""
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = "DataGridViewTextBoxColumn47"
+        Me.DataGridViewTextBoxColumn47.HeaderText = ""
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'Column53
         '
-        Me.Column53.HeaderText = "Column53"
+        Me.Column53.HeaderText = ""
         Me.Column53.Name = "Column53"
         '
         'Column54
         '
-        Me.Column54.HeaderText = "Column54"
+        Me.Column54.HeaderText = "رمز المادة"
         Me.Column54.Name = "Column54"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = "اسم المادة"
         Me.Column30.Name = "Column30"
         '
         'Column50
         '
-        Me.Column50.HeaderText = "Column50"
+        Me.Column50.HeaderText = "اللون"
         Me.Column50.Name = "Column50"
         '
         'Column51
         '
-        Me.Column51.HeaderText = "Column51"
+        Me.Column51.HeaderText = "المصدر"
         Me.Column51.Name = "Column51"
         '
         'Column52
         '
-        Me.Column52.HeaderText = "Column52"
+        Me.Column52.HeaderText = "الوصف"
         Me.Column52.Name = "Column52"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "Column31"
+        Me.Column31.HeaderText = "الوحدة"
         Me.Column31.Name = "Column31"
         '
         'Column33
         '
-        Me.Column33.HeaderText = "Column33"
+        Me.Column33.HeaderText = "باركود 2"
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "Column34"
+        Me.Column34.HeaderText = "وحدة 2"
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "Column35"
+        Me.Column35.HeaderText = "باركود 3"
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "Column36"
+        Me.Column36.HeaderText = "وحدة 3"
         Me.Column36.Name = "Column36"
         '
         'Column37
         '
-        Me.Column37.HeaderText = "Column37"
+        Me.Column37.HeaderText = "الكمية الحالية"
         Me.Column37.Name = "Column37"
         '
         'Column38
         '
-        Me.Column38.HeaderText = "Column38"
+        Me.Column38.HeaderText = "سعر الجملة"
         Me.Column38.Name = "Column38"
         '
         'Column39
         '
-        Me.Column39.HeaderText = "Column39"
+        Me.Column39.HeaderText = "سعر 1/2 الجملة"
         Me.Column39.Name = "Column39"
         '
         'Column40
         '
-        Me.Column40.HeaderText = "Column40"
+        Me.Column40.HeaderText = "سعر الموزع"
         Me.Column40.Name = "Column40"
         '
         'Column41
         '
-        Me.Column41.HeaderText = "Column41"
+        Me.Column41.HeaderText = "سعر التصدير"
         Me.Column41.Name = "Column41"
         '
         'Column42
         '
-        Me.Column42.HeaderText = "Column42"
+        Me.Column42.HeaderText = "سعر المفرق"
         Me.Column42.Name = "Column42"
         '
         'Column45
         '
-        Me.Column45.HeaderText = "Column45"
+        Me.Column45.HeaderText = "سعر المستهلك"
         Me.Column45.Name = "Column45"
         '
         'Column46
         '
-        Me.Column46.HeaderText = "Column46"
+        Me.Column46.HeaderText = "الوسطي"
         Me.Column46.Name = "Column46"
         '
         'Column47
         '
-        Me.Column47.HeaderText = "Column47"
+        Me.Column47.HeaderText = "آخر شراء"
         Me.Column47.Name = "Column47"
         '
         'Column48
         '
-        Me.Column48.HeaderText = "Column48"
+        Me.Column48.HeaderText = "آخر بيع"
         Me.Column48.Name = "Column48"
         '
         'TextBox10
@@ -2351,7 +2351,7 @@ Partial Class form253
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 129
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Button3
         '
@@ -2359,7 +2359,7 @@ Partial Class form253
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 130
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "بطاقة المادة"
         '
         'Label10
         '
@@ -2367,7 +2367,7 @@ Partial Class form253
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 131
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label31
         '
@@ -2383,7 +2383,7 @@ Partial Class form253
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 133
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'Label175
         '
@@ -2391,7 +2391,7 @@ Partial Class form253
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 134
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'ComboBox5
         '
@@ -2406,7 +2406,7 @@ Partial Class form253
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 136
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Label24
         '
@@ -2414,7 +2414,7 @@ Partial Class form253
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 137
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label74
         '
@@ -2422,7 +2422,7 @@ Partial Class form253
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 138
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Button1
         '
@@ -2430,7 +2430,7 @@ Partial Class form253
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 139
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'Label40
         '
@@ -2438,7 +2438,7 @@ Partial Class form253
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 140
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'Label32
         '
@@ -2446,7 +2446,7 @@ Partial Class form253
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 141
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'ComboBox15
         '
@@ -2461,7 +2461,7 @@ Partial Class form253
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 143
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label94
         '
@@ -2469,7 +2469,7 @@ Partial Class form253
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 144
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = "المندوب"
         '
         'TextBox28
         '
@@ -2492,7 +2492,7 @@ Partial Class form253
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 147
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'TextBox30
         '
@@ -2556,7 +2556,7 @@ Partial Class form253
         '
         'DataGridViewTextBoxColumn48
         '
-        Me.DataGridViewTextBoxColumn48.HeaderText = "DataGridViewTextBoxColumn48"
+        Me.DataGridViewTextBoxColumn48.HeaderText = ""
         Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
         '
         'PictureBox3
@@ -2572,7 +2572,7 @@ Partial Class form253
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 157
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = ""
         '
         'PictureBox4
         '
@@ -2594,7 +2594,7 @@ Partial Class form253
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 160
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "تقريب"
         '
         'PictureBox6
         '
@@ -2609,7 +2609,7 @@ Partial Class form253
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 162
-        Me.Label107.Text = "Label107"
+        Me.Label107.Text = ""
         '
         'Label106
         '
@@ -2617,7 +2617,7 @@ Partial Class form253
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 163
-        Me.Label106.Text = "Label106"
+        Me.Label106.Text = ""
         '
         'Label26
         '
@@ -2633,7 +2633,7 @@ Partial Class form253
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 165
-        Me.Label104.Text = "Label104"
+        Me.Label104.Text = ""
         '
         'TextBox40
         '
@@ -2683,7 +2683,7 @@ Partial Class form253
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 172
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "اسم الحساب"
         '
         'TextBox44
         '
@@ -2698,7 +2698,7 @@ Partial Class form253
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 174
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "رقم الجوال"
         '
         'TextBox43
         '
@@ -2713,7 +2713,7 @@ Partial Class form253
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 176
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = "مدير العملاء"
         '
         'PictureBox9
         '
@@ -2758,7 +2758,7 @@ Partial Class form253
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
         Me.Label105.TabIndex = 182
-        Me.Label105.Text = "Label105"
+        Me.Label105.Text = ""
         '
         'Label34
         '
@@ -2774,7 +2774,7 @@ Partial Class form253
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 184
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label23
         '
@@ -2782,7 +2782,7 @@ Partial Class form253
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 185
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'TextBox46
         '
@@ -2797,7 +2797,7 @@ Partial Class form253
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 187
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label109
         '
@@ -2805,7 +2805,7 @@ Partial Class form253
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
         Me.Label109.TabIndex = 188
-        Me.Label109.Text = "Label109"
+        Me.Label109.Text = ""
         '
         'ComboBox22
         '
@@ -2821,7 +2821,7 @@ Partial Class form253
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
         Me.GroupPanel1.TabIndex = 190
-        Me.GroupPanel1.Text = "GroupPanel1"
+        Me.GroupPanel1.Text = "خيارات"
         Me.GroupPanel1.Visible = False
         '
         'ButtonX1
@@ -2830,7 +2830,7 @@ Partial Class form253
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "إغلاق"
         '
         'ComboBox23
         '
@@ -2852,7 +2852,7 @@ Partial Class form253
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
         Me.Label110.TabIndex = 193
-        Me.Label110.Text = "Label110"
+        Me.Label110.Text = ""
         '
         'TextBox48
         '
@@ -2867,7 +2867,7 @@ Partial Class form253
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 195
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "نقدي"
         '
         'RadioButton4
         '
@@ -2875,7 +2875,7 @@ Partial Class form253
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 196
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "بطاقة"
         '
         'TextBox18
         '
@@ -2890,7 +2890,7 @@ Partial Class form253
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 198
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = "جوال الزبون"
         '
         'DateTimePicker1
         '
@@ -2940,7 +2940,7 @@ Partial Class form253
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 205
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "نوع الفاتورة"
         '
         'Label36
         '
@@ -2948,7 +2948,7 @@ Partial Class form253
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 206
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label38
         '
@@ -2956,7 +2956,7 @@ Partial Class form253
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 207
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إغلاق"
         '
         'MenuStrip1
         '
@@ -2969,7 +2969,7 @@ Partial Class form253
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = "ToolStripLabel7"
+        Me.ToolStripLabel7.Text = ""
         '
         'ToolStripComboBox3
         '
@@ -2979,22 +2979,22 @@ Partial Class form253
         'ToolStripMenuItem29
         '
         Me.ToolStripMenuItem29.Name = "ToolStripMenuItem29"
-        Me.ToolStripMenuItem29.Text = "ToolStripMenuItem29"
+        Me.ToolStripMenuItem29.Text = "أسعار المادة"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = ""
         '
         'ToolStripMenuItem33
         '
         Me.ToolStripMenuItem33.Name = "ToolStripMenuItem33"
-        Me.ToolStripMenuItem33.Text = "ToolStripMenuItem33"
+        Me.ToolStripMenuItem33.Text = "اختيار مواد متعددة"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripComboBox4
         '
@@ -3004,128 +3004,128 @@ Partial Class form253
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'ToolStripButton13
         '
         Me.ToolStripButton13.Name = "ToolStripButton13"
-        Me.ToolStripButton13.Text = "ToolStripButton13"
+        Me.ToolStripButton13.Text = "طباعة نقطة بيع"
         '
         'ToolStripButton14
         '
         Me.ToolStripButton14.Name = "ToolStripButton14"
-        Me.ToolStripButton14.Text = "ToolStripButton14"
+        Me.ToolStripButton14.Text = "طباعة"
         '
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = "ملف"
         '
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "حذف"
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = "استيراد من Excel"
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = "خيارات"
         '
         'ToolStripMenuItem26
         '
         Me.ToolStripMenuItem26.Name = "ToolStripMenuItem26"
-        Me.ToolStripMenuItem26.Text = "ToolStripMenuItem26"
+        Me.ToolStripMenuItem26.Text = "طباعة نقطة بيع"
         '
         'ToolStripMenuItemb1
         '
         Me.ToolStripMenuItemb1.Name = "ToolStripMenuItemb1"
-        Me.ToolStripMenuItemb1.Text = "ToolStripMenuItemb1"
+        Me.ToolStripMenuItemb1.Text = ""
         '
         'ToolStripMenuItem27
         '
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
-        Me.ToolStripMenuItem27.Text = "ToolStripMenuItem27"
+        Me.ToolStripMenuItem27.Text = "التقريب"
         '
         'ToolStripSplitButton3
         '
         Me.ToolStripSplitButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripMenuItem8, Me.ToolStripMenuItem9, Me.ToolStripMenuItem10, Me.ToolStripMenuItem11})
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "ToolStripSplitButton3"
+        Me.ToolStripSplitButton3.Text = "الأسعار"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "جملة"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "1/2 جملة"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "تصدير"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "مفرق"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "مستهلك"
         '
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Text = "ToolStripMenuItem8"
+        Me.ToolStripMenuItem8.Text = "سعر آخر بيع عام"
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "سعر آخر بيع للزبون"
         '
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = "السعر الوسطي"
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = "سعر آخر شراء"
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = "رقم الفاتورة"
         '
         'ToolStripComboBox2
         '
@@ -3140,52 +3140,52 @@ Partial Class form253
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = "تعديل فاتورة"
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "سند قبض"
         '
         'Panel2
         '
@@ -3228,7 +3228,7 @@ Partial Class form253
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 3
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إغلاق"
         '
         'Button6
         '
@@ -3236,7 +3236,7 @@ Partial Class form253
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 4
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "تعديل"
         '
         'Label39
         '
@@ -3244,7 +3244,7 @@ Partial Class form253
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 210
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'GroupBox23
         '
@@ -3253,7 +3253,7 @@ Partial Class form253
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 211
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -3262,7 +3262,7 @@ Partial Class form253
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -3270,7 +3270,7 @@ Partial Class form253
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 212
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -3278,7 +3278,7 @@ Partial Class form253
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 213
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -3286,7 +3286,7 @@ Partial Class form253
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 214
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -3294,7 +3294,7 @@ Partial Class form253
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 215
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -3302,7 +3302,7 @@ Partial Class form253
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 216
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label41
         '
@@ -3318,7 +3318,7 @@ Partial Class form253
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 218
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'PictureBox1
         '
@@ -3329,7 +3329,7 @@ Partial Class form253
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'TextBox4
@@ -3345,7 +3345,7 @@ Partial Class form253
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 221
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -3353,7 +3353,7 @@ Partial Class form253
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 222
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'TextBox9
         '
@@ -3371,7 +3371,7 @@ Partial Class form253
         '
         'CalendarColumn2
         '
-        Me.CalendarColumn2.HeaderText = "CalendarColumn2"
+        Me.CalendarColumn2.HeaderText = ""
         Me.CalendarColumn2.Name = "CalendarColumn2"
         '
         'ComboBox13
@@ -3383,27 +3383,27 @@ Partial Class form253
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'Label52
@@ -3412,7 +3412,7 @@ Partial Class form253
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 226
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "طريقة التسليم"
         '
         'ComboBox14
         '
@@ -3428,7 +3428,7 @@ Partial Class form253
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 228
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'ProgressBar1
         '
@@ -3482,7 +3482,7 @@ Partial Class form253
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox22.TabIndex = 235
-        Me.GroupBox22.Text = "GroupBox22"
+        Me.GroupBox22.Text = "تأكيد الحفظ"
         Me.GroupBox22.Visible = False
         '
         'Button9
@@ -3491,7 +3491,7 @@ Partial Class form253
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إلغاء"
         '
         'Button8
         '
@@ -3499,7 +3499,7 @@ Partial Class form253
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 236
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'ToolStrip1
         '
@@ -3519,17 +3519,17 @@ Partial Class form253
         'ToolStripButton12
         '
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "ToolStripButton12"
+        Me.ToolStripButton12.Text = "تحديث الأسعار"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "تذكير"
         '
         'ToolStripComboBox1
         '
@@ -3539,17 +3539,17 @@ Partial Class form253
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "موزع"
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = "رصيد الكمية"
         '
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = "حركة المادة"
         '
         'Label46
         '
@@ -3557,7 +3557,7 @@ Partial Class form253
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 239
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Panel1
         '
@@ -3573,7 +3573,7 @@ Partial Class form253
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 241
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'ListView7
         '
@@ -3591,7 +3591,7 @@ Partial Class form253
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 243
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'Panel5
         '
@@ -3609,7 +3609,7 @@ Partial Class form253
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -3617,7 +3617,7 @@ Partial Class form253
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'RadioButton6
         '
@@ -3625,7 +3625,7 @@ Partial Class form253
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'Panel6
         '
@@ -3642,7 +3642,7 @@ Partial Class form253
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 0
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "حسب الأرقام"
         '
         'RadioButton2
         '
@@ -3650,7 +3650,7 @@ Partial Class form253
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "حسب الفرع"
         '
         'ToolTip1
         '
