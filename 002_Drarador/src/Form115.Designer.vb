@@ -477,7 +477,7 @@ Partial Class Form115
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "الفاتورة"
         '
         'TabControlPanel2
         '
@@ -491,7 +491,7 @@ Partial Class Form115
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = "الدفع"
         '
         'Label54
         '
@@ -517,7 +517,7 @@ Partial Class Form115
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -525,7 +525,7 @@ Partial Class Form115
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'RadioButton6
         '
@@ -533,7 +533,7 @@ Partial Class Form115
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'PictureBox2
         '
@@ -548,7 +548,7 @@ Partial Class Form115
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 4
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -556,7 +556,7 @@ Partial Class Form115
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 5
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -588,7 +588,7 @@ Partial Class Form115
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 9
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'TextBox12
         '
@@ -603,7 +603,7 @@ Partial Class Form115
         Me.ButtonX9.Name = "ButtonX9"
         Me.ButtonX9.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX9.TabIndex = 11
-        Me.ButtonX9.Text = "ButtonX9"
+        Me.ButtonX9.Text = "تغيير العرض"
         '
         'ButtonX8
         '
@@ -611,7 +611,7 @@ Partial Class Form115
         Me.ButtonX8.Name = "ButtonX8"
         Me.ButtonX8.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX8.TabIndex = 12
-        Me.ButtonX8.Text = "ButtonX8"
+        Me.ButtonX8.Text = ""
         '
         'ButtonX7
         '
@@ -619,7 +619,7 @@ Partial Class Form115
         Me.ButtonX7.Name = "ButtonX7"
         Me.ButtonX7.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX7.TabIndex = 13
-        Me.ButtonX7.Text = "ButtonX7"
+        Me.ButtonX7.Text = "تصغير"
         '
         'ButtonX6
         '
@@ -627,7 +627,7 @@ Partial Class Form115
         Me.ButtonX6.Name = "ButtonX6"
         Me.ButtonX6.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX6.TabIndex = 14
-        Me.ButtonX6.Text = "ButtonX6"
+        Me.ButtonX6.Text = "تكبير"
         '
         'ListView1
         '
@@ -641,27 +641,27 @@ Partial Class Form115
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ButtonX5
@@ -670,7 +670,7 @@ Partial Class Form115
         Me.ButtonX5.Name = "ButtonX5"
         Me.ButtonX5.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX5.TabIndex = 16
-        Me.ButtonX5.Text = "ButtonX5"
+        Me.ButtonX5.Text = "حذف الصورة"
         '
         'ButtonX4
         '
@@ -678,7 +678,7 @@ Partial Class Form115
         Me.ButtonX4.Name = "ButtonX4"
         Me.ButtonX4.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX4.TabIndex = 17
-        Me.ButtonX4.Text = "ButtonX4"
+        Me.ButtonX4.Text = "طباعة الصورة"
         '
         'ButtonX3
         '
@@ -686,7 +686,7 @@ Partial Class Form115
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX3.TabIndex = 18
-        Me.ButtonX3.Text = "ButtonX3"
+        Me.ButtonX3.Text = "حفظ الصورة باسم"
         '
         'ButtonX2
         '
@@ -694,7 +694,7 @@ Partial Class Form115
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 19
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = "مدير العملاء"
         '
         'ButtonX1
         '
@@ -702,7 +702,7 @@ Partial Class Form115
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 20
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "إغلاق"
         '
         'Label64
         '
@@ -710,7 +710,7 @@ Partial Class Form115
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 21
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'TextBox13
         '
@@ -725,7 +725,7 @@ Partial Class Form115
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 23
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label66
         '
@@ -733,7 +733,7 @@ Partial Class Form115
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 24
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Panel4
         '
@@ -755,7 +755,7 @@ Partial Class Form115
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 27
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'TabControl2
         '
@@ -781,7 +781,7 @@ Partial Class Form115
         '
         Me.TabItem4.AttachedControl = Me.TabControlPanel4
         Me.TabItem4.Name = "TabItem4"
-        Me.TabItem4.Text = "TabItem4"
+        Me.TabItem4.Text = "العميل"
         '
         'TabControlPanel4
         '
@@ -795,7 +795,7 @@ Partial Class Form115
         '
         Me.TabItem3.AttachedControl = Me.TabControlPanel3
         Me.TabItem3.Name = "TabItem3"
-        Me.TabItem3.Text = "TabItem3"
+        Me.TabItem3.Text = "التوصيل"
         '
         'DataGridView3
         '
@@ -809,42 +809,42 @@ Partial Class Form115
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = "DataGridViewTextBoxColumn44"
+        Me.DataGridViewTextBoxColumn44.HeaderText = ""
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = "DataGridViewTextBoxColumn45"
+        Me.DataGridViewTextBoxColumn45.HeaderText = ""
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = "DataGridViewTextBoxColumn46"
+        Me.DataGridViewTextBoxColumn46.HeaderText = ""
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = "DataGridViewTextBoxColumn47"
+        Me.DataGridViewTextBoxColumn47.HeaderText = ""
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'Column56
         '
-        Me.Column56.HeaderText = "Column56"
+        Me.Column56.HeaderText = ""
         Me.Column56.Name = "Column56"
         '
         'Column57
         '
-        Me.Column57.HeaderText = "Column57"
+        Me.Column57.HeaderText = ""
         Me.Column57.Name = "Column57"
         '
         'Column59
         '
-        Me.Column59.HeaderText = "Column59"
+        Me.Column59.HeaderText = "الحساب"
         Me.Column59.Name = "Column59"
         '
         'Column55
         '
-        Me.Column55.HeaderText = "Column55"
+        Me.Column55.HeaderText = "البيان"
         Me.Column55.Name = "Column55"
         '
         'ButtonX11
@@ -853,7 +853,7 @@ Partial Class Form115
         Me.ButtonX11.Name = "ButtonX11"
         Me.ButtonX11.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX11.TabIndex = 30
-        Me.ButtonX11.Text = "ButtonX11"
+        Me.ButtonX11.Text = "إذن صرف مالي"
         '
         'DateTimePicker1
         '
@@ -876,7 +876,7 @@ Partial Class Form115
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 33
-        Me.Label217.Text = "Label217"
+        Me.Label217.Text = ""
         '
         'Label55
         '
@@ -884,7 +884,7 @@ Partial Class Form115
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 34
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox19
         '
@@ -914,7 +914,7 @@ Partial Class Form115
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 38
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'ToolStrip1
         '
@@ -927,22 +927,22 @@ Partial Class Form115
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = "ملف"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStrip2
         '
@@ -955,17 +955,17 @@ Partial Class Form115
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -975,37 +975,37 @@ Partial Class Form115
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = "تعديل فاتورة"
         '
         'ToolStripButton12
         '
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "ToolStripButton12"
+        Me.ToolStripButton12.Text = "تحديث الأسعار"
         '
         'ToolStripComboBox1
         '
@@ -1018,7 +1018,7 @@ Partial Class Form115
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 41
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'ComboBox3
         '
@@ -1040,7 +1040,7 @@ Partial Class Form115
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 44
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'RadioButton1
         '
@@ -1048,7 +1048,7 @@ Partial Class Form115
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 45
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "آجل"
         '
         'Label31
         '
@@ -1064,7 +1064,7 @@ Partial Class Form115
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 47
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'CheckBox1
         '
@@ -1072,7 +1072,7 @@ Partial Class Form115
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 48
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Button1
         '
@@ -1080,7 +1080,7 @@ Partial Class Form115
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 49
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'Label10
         '
@@ -1088,7 +1088,7 @@ Partial Class Form115
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 50
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label74
         '
@@ -1096,7 +1096,7 @@ Partial Class Form115
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 51
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Label24
         '
@@ -1104,7 +1104,7 @@ Partial Class Form115
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 52
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'ComboBox5
         '
@@ -1119,7 +1119,7 @@ Partial Class Form115
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 54
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'Button3
         '
@@ -1127,7 +1127,7 @@ Partial Class Form115
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 55
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "بطاقة المادة"
         '
         'ListBox3
         '
@@ -1142,7 +1142,7 @@ Partial Class Form115
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 57
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "بحث"
         '
         'ProgressBar1
         '
@@ -1160,37 +1160,37 @@ Partial Class Form115
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "جملة"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "1/2 جملة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "موزع"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "تصدير"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "مفرق"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "مستهلك"
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = "رصيد الكمية"
         '
         'ToolStripSeparator1
         '
@@ -1205,7 +1205,7 @@ Partial Class Form115
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = "سعر آخر بيع للزبون"
         '
         'ToolStripSeparator3
         '
@@ -1215,12 +1215,12 @@ Partial Class Form115
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = "السعر الوسطي"
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = "سعر آخر شراء"
         '
         'ToolStripSeparator4
         '
@@ -1230,32 +1230,32 @@ Partial Class Form115
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Text = "ToolStripMenuItem18"
+        Me.ToolStripMenuItem18.Text = "الأسطر"
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = "حذف السطر"
         '
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = "حركة المادة"
         '
         'ToolStripMenuItem19
         '
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Text = "ToolStripMenuItem19"
+        Me.ToolStripMenuItem19.Text = "المادة"
         '
         'ToolStripSeparator5
         '
@@ -1292,7 +1292,7 @@ Partial Class Form115
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 62
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "رقم المستند"
         '
         'TextBox7
         '
@@ -1307,7 +1307,7 @@ Partial Class Form115
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 64
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'TextBox6
         '
@@ -1322,7 +1322,7 @@ Partial Class Form115
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 66
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label23
         '
@@ -1346,7 +1346,7 @@ Partial Class Form115
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 69
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label19
         '
@@ -1354,7 +1354,7 @@ Partial Class Form115
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 70
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label8
         '
@@ -1362,7 +1362,7 @@ Partial Class Form115
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 71
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label7
         '
@@ -1370,7 +1370,7 @@ Partial Class Form115
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 72
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'Label6
         '
@@ -1378,7 +1378,7 @@ Partial Class Form115
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 73
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label5
         '
@@ -1386,7 +1386,7 @@ Partial Class Form115
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 74
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox2
         '
@@ -1401,7 +1401,7 @@ Partial Class Form115
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 76
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'TextBox8
         '
@@ -1416,7 +1416,7 @@ Partial Class Form115
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 78
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "أجور النقل"
         '
         'ComboBox2
         '
@@ -1446,7 +1446,7 @@ Partial Class Form115
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 82
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label1
         '
@@ -1454,7 +1454,7 @@ Partial Class Form115
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 83
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'Label48
         '
@@ -1470,7 +1470,7 @@ Partial Class Form115
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 85
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'DomainUpDown1
         '
@@ -1486,7 +1486,7 @@ Partial Class Form115
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 87
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'ComboBox4
         '
@@ -1501,7 +1501,7 @@ Partial Class Form115
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 89
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'ListBox13
         '
@@ -1530,7 +1530,7 @@ Partial Class Form115
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 93
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = ""
         '
         'Label126
         '
@@ -1538,7 +1538,7 @@ Partial Class Form115
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 94
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = ""
         '
         'ComboBox7
         '
@@ -1553,7 +1553,7 @@ Partial Class Form115
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 96
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "نقدي"
         '
         'RadioButton4
         '
@@ -1561,7 +1561,7 @@ Partial Class Form115
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 97
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "بطاقة"
         '
         'TextBox18
         '
@@ -1576,7 +1576,7 @@ Partial Class Form115
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 99
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = "جوال الزبون"
         '
         'Label12
         '
@@ -1600,7 +1600,7 @@ Partial Class Form115
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 102
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "فئة السعر"
         '
         'Label14
         '
@@ -1608,7 +1608,7 @@ Partial Class Form115
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 103
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "رقم الجوال"
         '
         'Label17
         '
@@ -1638,217 +1638,217 @@ Partial Class Form115
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "الإجمالي"
         Me.Column9.Name = "Column9"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = ""
         Me.Column24.Name = "Column24"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'Column28
         '
-        Me.Column28.HeaderText = "Column28"
+        Me.Column28.HeaderText = "تاريخ الصلاحية"
         Me.Column28.Name = "Column28"
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = "DataGridViewTextBoxColumn43"
+        Me.DataGridViewTextBoxColumn43.HeaderText = ""
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'CalendarColumn1
         '
-        Me.CalendarColumn1.HeaderText = "CalendarColumn1"
+        Me.CalendarColumn1.HeaderText = ""
         Me.CalendarColumn1.Name = "CalendarColumn1"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = ""
         Me.Column25.Name = "Column25"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = ""
         Me.Column18.Name = "Column18"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = ""
         Me.Column26.Name = "Column26"
         '
         'Column27
         '
-        Me.Column27.HeaderText = "Column27"
+        Me.Column27.HeaderText = ""
         Me.Column27.Name = "Column27"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'DataGridViewTextBoxColumn48
         '
-        Me.DataGridViewTextBoxColumn48.HeaderText = "DataGridViewTextBoxColumn48"
+        Me.DataGridViewTextBoxColumn48.HeaderText = ""
         Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
         '
         'Column125
         '
-        Me.Column125.HeaderText = "Column125"
+        Me.Column125.HeaderText = "الوصف"
         Me.Column125.Name = "Column125"
         '
         'TextBox3
@@ -1871,7 +1871,7 @@ Partial Class Form115
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 109
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "تاريخ الاستحقاق"
         '
         'DateTimePicker2
         '
@@ -1886,7 +1886,7 @@ Partial Class Form115
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 111
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "خصم بالقيمة"
         '
         'Label33
         '
@@ -1910,7 +1910,7 @@ Partial Class Form115
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 114
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'ComboBox10
         '
@@ -1925,7 +1925,7 @@ Partial Class Form115
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 116
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "نوع الفاتورة"
         '
         'Label36
         '
@@ -1933,7 +1933,7 @@ Partial Class Form115
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 117
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'MenuStrip1
         '
@@ -1946,62 +1946,62 @@ Partial Class Form115
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "حذف"
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = "استيراد من Excel"
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = "تحديث"
         '
         'ToolStripMenuItem27
         '
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
-        Me.ToolStripMenuItem27.Text = "ToolStripMenuItem27"
+        Me.ToolStripMenuItem27.Text = "التقريب"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = "أسعار المادة"
         '
         'ToolStripMenuItem28
         '
         Me.ToolStripMenuItem28.Name = "ToolStripMenuItem28"
-        Me.ToolStripMenuItem28.Text = "ToolStripMenuItem28"
+        Me.ToolStripMenuItem28.Text = "اختيار مواد متعددة"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "إغلاق"
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = "رقم الفاتورة"
         '
         'ToolStripComboBox4
         '
@@ -2016,12 +2016,12 @@ Partial Class Form115
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'Panel3
         '
@@ -2039,7 +2039,7 @@ Partial Class Form115
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'TextBox10
         '
@@ -2054,7 +2054,7 @@ Partial Class Form115
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 120
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'GroupBox23
         '
@@ -2063,7 +2063,7 @@ Partial Class Form115
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 121
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -2072,7 +2072,7 @@ Partial Class Form115
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -2080,7 +2080,7 @@ Partial Class Form115
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 122
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -2088,7 +2088,7 @@ Partial Class Form115
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 123
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -2096,7 +2096,7 @@ Partial Class Form115
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 124
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -2104,7 +2104,7 @@ Partial Class Form115
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 125
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -2112,7 +2112,7 @@ Partial Class Form115
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 126
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label44
         '
@@ -2120,7 +2120,7 @@ Partial Class Form115
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 127
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'PictureBox1
         '
@@ -2137,7 +2137,7 @@ Partial Class Form115
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(222, 54)
         Me.GroupBox22.TabIndex = 129
-        Me.GroupBox22.Text = "GroupBox22"
+        Me.GroupBox22.Text = "تأكيد الحفظ"
         Me.GroupBox22.Visible = False
         '
         'Button9
@@ -2146,7 +2146,7 @@ Partial Class Form115
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إلغاء"
         '
         'Button8
         '
@@ -2154,7 +2154,7 @@ Partial Class Form115
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 1
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'ListView3
         '
@@ -2169,47 +2169,47 @@ Partial Class Form115
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "ColumnHeader13"
+        Me.ColumnHeader13.Text = ""
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = ""
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = ""
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = ""
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = ""
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'ListView2
@@ -2224,32 +2224,32 @@ Partial Class Form115
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = ""
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = ""
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "ColumnHeader11"
+        Me.ColumnHeader11.Text = ""
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "ColumnHeader12"
+        Me.ColumnHeader12.Text = ""
         Me.ColumnHeader12.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'DataGridView2
@@ -2264,272 +2264,272 @@ Partial Class Form115
         '
         'CalendarColumn2
         '
-        Me.CalendarColumn2.HeaderText = "CalendarColumn2"
+        Me.CalendarColumn2.HeaderText = ""
         Me.CalendarColumn2.Name = "CalendarColumn2"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.HeaderText = ""
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'DataGridViewTextBoxColumn27
         '
-        Me.DataGridViewTextBoxColumn27.HeaderText = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.HeaderText = ""
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         '
         'DataGridViewTextBoxColumn28
         '
-        Me.DataGridViewTextBoxColumn28.HeaderText = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.HeaderText = ""
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         '
         'DataGridViewTextBoxColumn29
         '
-        Me.DataGridViewTextBoxColumn29.HeaderText = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.HeaderText = ""
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         '
         'DataGridViewTextBoxColumn30
         '
-        Me.DataGridViewTextBoxColumn30.HeaderText = "DataGridViewTextBoxColumn30"
+        Me.DataGridViewTextBoxColumn30.HeaderText = ""
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
         '
         'DataGridViewTextBoxColumn31
         '
-        Me.DataGridViewTextBoxColumn31.HeaderText = "DataGridViewTextBoxColumn31"
+        Me.DataGridViewTextBoxColumn31.HeaderText = ""
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
         '
         'DataGridViewTextBoxColumn32
         '
-        Me.DataGridViewTextBoxColumn32.HeaderText = "DataGridViewTextBoxColumn32"
+        Me.DataGridViewTextBoxColumn32.HeaderText = ""
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
         '
         'DataGridViewTextBoxColumn33
         '
-        Me.DataGridViewTextBoxColumn33.HeaderText = "DataGridViewTextBoxColumn33"
+        Me.DataGridViewTextBoxColumn33.HeaderText = ""
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn34
         '
-        Me.DataGridViewTextBoxColumn34.HeaderText = "DataGridViewTextBoxColumn34"
+        Me.DataGridViewTextBoxColumn34.HeaderText = ""
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
         '
         'Column53
         '
-        Me.Column53.HeaderText = "Column53"
+        Me.Column53.HeaderText = ""
         Me.Column53.Name = "Column53"
         '
         'Column44
         '
-        Me.Column44.HeaderText = "Column44"
+        Me.Column44.HeaderText = ""
         Me.Column44.Name = "Column44"
         '
         'Column54
         '
-        Me.Column54.HeaderText = "Column54"
+        Me.Column54.HeaderText = "رمز المادة"
         Me.Column54.Name = "Column54"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = "اسم المادة"
         Me.Column30.Name = "Column30"
         '
         'Column50
         '
-        Me.Column50.HeaderText = "Column50"
+        Me.Column50.HeaderText = "اللون"
         Me.Column50.Name = "Column50"
         '
         'Column51
         '
-        Me.Column51.HeaderText = "Column51"
+        Me.Column51.HeaderText = "المصدر"
         Me.Column51.Name = "Column51"
         '
         'Column52
         '
-        Me.Column52.HeaderText = "Column52"
+        Me.Column52.HeaderText = "الوصف"
         Me.Column52.Name = "Column52"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "Column31"
+        Me.Column31.HeaderText = "الوحدة"
         Me.Column31.Name = "Column31"
         '
         'Column33
         '
-        Me.Column33.HeaderText = "Column33"
+        Me.Column33.HeaderText = "باركود 2"
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "Column34"
+        Me.Column34.HeaderText = "وحدة 2"
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "Column35"
+        Me.Column35.HeaderText = "باركود 3"
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "Column36"
+        Me.Column36.HeaderText = "وحدة 3"
         Me.Column36.Name = "Column36"
         '
         'Column37
         '
-        Me.Column37.HeaderText = "Column37"
+        Me.Column37.HeaderText = "الكمية الحالية"
         Me.Column37.Name = "Column37"
         '
         'Column38
         '
-        Me.Column38.HeaderText = "Column38"
+        Me.Column38.HeaderText = "سعر الجملة"
         Me.Column38.Name = "Column38"
         '
         'Column39
         '
-        Me.Column39.HeaderText = "Column39"
+        Me.Column39.HeaderText = "سعر 1/2 الجملة"
         Me.Column39.Name = "Column39"
         '
         'Column40
         '
-        Me.Column40.HeaderText = "Column40"
+        Me.Column40.HeaderText = "سعر الموزع"
         Me.Column40.Name = "Column40"
         '
         'Column41
         '
-        Me.Column41.HeaderText = "Column41"
+        Me.Column41.HeaderText = "سعر التصدير"
         Me.Column41.Name = "Column41"
         '
         'Column42
         '
-        Me.Column42.HeaderText = "Column42"
+        Me.Column42.HeaderText = "سعر المفرق"
         Me.Column42.Name = "Column42"
         '
         'Column45
         '
-        Me.Column45.HeaderText = "Column45"
+        Me.Column45.HeaderText = "سعر المستهلك"
         Me.Column45.Name = "Column45"
         '
         'Column46
         '
-        Me.Column46.HeaderText = "Column46"
+        Me.Column46.HeaderText = "الوسطي"
         Me.Column46.Name = "Column46"
         '
         'Column47
         '
-        Me.Column47.HeaderText = "Column47"
+        Me.Column47.HeaderText = "آخر شراء"
         Me.Column47.Name = "Column47"
         '
         'Column48
         '
-        Me.Column48.HeaderText = "Column48"
+        Me.Column48.HeaderText = "آخر بيع"
         Me.Column48.Name = "Column48"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'DataGridViewTextBoxColumn35
         '
-        Me.DataGridViewTextBoxColumn35.HeaderText = "DataGridViewTextBoxColumn35"
+        Me.DataGridViewTextBoxColumn35.HeaderText = ""
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
         '
         'DataGridViewTextBoxColumn36
         '
-        Me.DataGridViewTextBoxColumn36.HeaderText = "DataGridViewTextBoxColumn36"
+        Me.DataGridViewTextBoxColumn36.HeaderText = ""
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
         '
         'DataGridViewTextBoxColumn37
         '
-        Me.DataGridViewTextBoxColumn37.HeaderText = "DataGridViewTextBoxColumn37"
+        Me.DataGridViewTextBoxColumn37.HeaderText = ""
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
         '
         'DataGridViewTextBoxColumn38
         '
-        Me.DataGridViewTextBoxColumn38.HeaderText = "DataGridViewTextBoxColumn38"
+        Me.DataGridViewTextBoxColumn38.HeaderText = ""
         Me.DataGridViewTextBoxColumn38.Name = "DataGridViewTextBoxColumn38"
         '
         'DataGridViewTextBoxColumn39
         '
-        Me.DataGridViewTextBoxColumn39.HeaderText = "DataGridViewTextBoxColumn39"
+        Me.DataGridViewTextBoxColumn39.HeaderText = ""
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
         '
         'DataGridViewTextBoxColumn40
         '
-        Me.DataGridViewTextBoxColumn40.HeaderText = "DataGridViewTextBoxColumn40"
+        Me.DataGridViewTextBoxColumn40.HeaderText = ""
         Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
         '
         'DataGridViewTextBoxColumn41
         '
-        Me.DataGridViewTextBoxColumn41.HeaderText = "DataGridViewTextBoxColumn41"
+        Me.DataGridViewTextBoxColumn41.HeaderText = ""
         Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
         '
         'DataGridViewTextBoxColumn42
         '
-        Me.DataGridViewTextBoxColumn42.HeaderText = "DataGridViewTextBoxColumn42"
+        Me.DataGridViewTextBoxColumn42.HeaderText = ""
         Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
         '
         'TextBox4
@@ -2545,7 +2545,7 @@ Partial Class Form115
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 134
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label16
         '
@@ -2561,7 +2561,7 @@ Partial Class Form115
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 136
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'ComboBox11
         '
@@ -2576,7 +2576,7 @@ Partial Class Form115
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 138
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label39
         '
@@ -2584,7 +2584,7 @@ Partial Class Form115
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 139
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label35
         '
@@ -2592,7 +2592,7 @@ Partial Class Form115
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 140
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label18
         '
@@ -2600,7 +2600,7 @@ Partial Class Form115
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 141
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'PanelEx1
         '
@@ -2647,7 +2647,7 @@ Partial Class Form115
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 147
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'ListBox7
         '
@@ -2684,7 +2684,7 @@ Partial Class Form115
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 152
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label52
         '
@@ -2700,7 +2700,7 @@ Partial Class Form115
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 154
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'Label62
         '
@@ -2724,7 +2724,7 @@ Partial Class Form115
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 157
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'Label1056
         '
