@@ -295,7 +295,7 @@ Partial Class Form130
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 0
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'DateTimePicker2
         '
@@ -325,7 +325,7 @@ Partial Class Form130
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 4
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'ComboBox1
         '
@@ -348,7 +348,7 @@ Partial Class Form130
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 7
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'TextBox9
         '
@@ -363,7 +363,7 @@ Partial Class Form130
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 9
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label6
         '
@@ -371,7 +371,7 @@ Partial Class Form130
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 10
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Button5
         '
@@ -379,7 +379,7 @@ Partial Class Form130
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 11
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'Label13
         '
@@ -387,7 +387,7 @@ Partial Class Form130
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 12
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "فئة السعر"
         '
         'Label80
         '
@@ -395,7 +395,7 @@ Partial Class Form130
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 13
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'ComboBox8
         '
@@ -417,7 +417,7 @@ Partial Class Form130
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 16
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = ""
         '
         'Label126
         '
@@ -425,7 +425,7 @@ Partial Class Form130
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 17
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = ""
         '
         'ProgressBar1
         '
@@ -447,7 +447,7 @@ Partial Class Form130
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 20
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label22
         '
@@ -470,7 +470,7 @@ Partial Class Form130
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 23
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label26
         '
@@ -478,7 +478,7 @@ Partial Class Form130
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 24
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label5
         '
@@ -486,7 +486,7 @@ Partial Class Form130
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 25
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label10
         '
@@ -494,7 +494,7 @@ Partial Class Form130
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 26
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'GroupBox23
         '
@@ -503,7 +503,7 @@ Partial Class Form130
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 27
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -512,7 +512,7 @@ Partial Class Form130
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -520,7 +520,7 @@ Partial Class Form130
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 28
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -528,7 +528,7 @@ Partial Class Form130
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 29
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -536,7 +536,7 @@ Partial Class Form130
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 30
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -544,7 +544,7 @@ Partial Class Form130
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 31
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -552,7 +552,7 @@ Partial Class Form130
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 32
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Panel2
         '
@@ -582,7 +582,7 @@ Partial Class Form130
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 1
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إغلاق"
         '
         'Button6
         '
@@ -590,7 +590,7 @@ Partial Class Form130
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 2
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "تعديل"
         '
         'TextBox16
         '
@@ -621,7 +621,7 @@ Partial Class Form130
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 34
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label38
         '
@@ -629,7 +629,7 @@ Partial Class Form130
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 35
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إغلاق"
         '
         'Label103
         '
@@ -637,7 +637,7 @@ Partial Class Form130
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 36
-        Me.Label103.Text = "Label103"
+        Me.Label103.Text = ""
         '
         'Label97
         '
@@ -645,7 +645,7 @@ Partial Class Form130
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 37
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = ""
         '
         'Label35
         '
@@ -653,7 +653,7 @@ Partial Class Form130
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 38
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label101
         '
@@ -661,7 +661,7 @@ Partial Class Form130
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 39
-        Me.Label101.Text = "Label101"
+        Me.Label101.Text = ""
         '
         'GroupBox22
         '
@@ -670,7 +670,7 @@ Partial Class Form130
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox22.TabIndex = 40
-        Me.GroupBox22.Text = "GroupBox22"
+        Me.GroupBox22.Text = "تأكيد الحفظ"
         '
         'Button9
         '
@@ -678,7 +678,7 @@ Partial Class Form130
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إلغاء"
         '
         'Button8
         '
@@ -686,7 +686,7 @@ Partial Class Form130
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 41
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'ListView3
         '
@@ -700,47 +700,47 @@ Partial Class Form130
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "ColumnHeader13"
+        Me.ColumnHeader13.Text = ""
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = ""
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = ""
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = ""
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = ""
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'ListView2
@@ -755,32 +755,32 @@ Partial Class Form130
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = ""
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = ""
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "ColumnHeader11"
+        Me.ColumnHeader11.Text = ""
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "ColumnHeader12"
+        Me.ColumnHeader12.Text = ""
         Me.ColumnHeader12.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'ToolStrip1
@@ -794,22 +794,22 @@ Partial Class Form130
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStrip2
         '
@@ -822,17 +822,17 @@ Partial Class Form130
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -842,57 +842,57 @@ Partial Class Form130
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = "تعديل فاتورة"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "سند قبض"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = ""
         '
         'ToolStripButton12
         '
         Me.ToolStripButton12.Name = "ToolStripButton12"
-        Me.ToolStripButton12.Text = "ToolStripButton12"
+        Me.ToolStripButton12.Text = "طباعة"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = ""
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = "رقم الفاتورة"
         '
         'DataGridView1
         '
@@ -906,167 +906,167 @@ Partial Class Form130
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الفرع"
         Me.Column18.Name = "Column18"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "تاريخ الصلاحية"
         Me.Column17.Name = "Column17"
         '
         'DataGridView2
@@ -1081,32 +1081,32 @@ Partial Class Form130
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "الإجمالي"
         Me.Column9.Name = "Column9"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'Label12
@@ -1123,7 +1123,7 @@ Partial Class Form130
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 49
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "بحث"
         '
         'ComboBox19
         '
@@ -1167,7 +1167,7 @@ Partial Class Form130
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 55
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label18
         '
@@ -1175,7 +1175,7 @@ Partial Class Form130
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 56
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label4
         '
@@ -1183,7 +1183,7 @@ Partial Class Form130
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 57
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label28
         '
@@ -1191,7 +1191,7 @@ Partial Class Form130
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 58
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "رقم المستند"
         '
         'Label1
         '
@@ -1199,7 +1199,7 @@ Partial Class Form130
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 59
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'ListBox2
         '
@@ -1215,7 +1215,7 @@ Partial Class Form130
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 61
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'TextBox4
         '
@@ -1230,7 +1230,7 @@ Partial Class Form130
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 63
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -1238,7 +1238,7 @@ Partial Class Form130
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 64
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'TextBox1
         '
@@ -1267,7 +1267,7 @@ Partial Class Form130
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 68
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "تاريخ الاستحقاق"
         '
         'ComboBox20
         '
@@ -1282,7 +1282,7 @@ Partial Class Form130
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 70
-        Me.Label122.Text = "Label122"
+        Me.Label122.Text = ""
         '
         'DomainUpDown1
         '
@@ -1306,7 +1306,7 @@ Partial Class Form130
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 73
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label207
         '
@@ -1314,7 +1314,7 @@ Partial Class Form130
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 74
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'Label217
         '
@@ -1322,7 +1322,7 @@ Partial Class Form130
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 75
-        Me.Label217.Text = "Label217"
+        Me.Label217.Text = ""
         '
         'Label216
         '
@@ -1338,7 +1338,7 @@ Partial Class Form130
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 77
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Panel3
         '
@@ -1363,7 +1363,7 @@ Partial Class Form130
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'ListView1
         '
@@ -1377,22 +1377,22 @@ Partial Class Form130
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'Label44
@@ -1401,7 +1401,7 @@ Partial Class Form130
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 80
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Label24
         '
@@ -1409,7 +1409,7 @@ Partial Class Form130
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 81
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'CheckBox2
         '
@@ -1417,7 +1417,7 @@ Partial Class Form130
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 82
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'CheckBox1
         '
@@ -1425,7 +1425,7 @@ Partial Class Form130
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 83
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Label33
         '
@@ -1433,7 +1433,7 @@ Partial Class Form130
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 84
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label40
         '
@@ -1441,7 +1441,7 @@ Partial Class Form130
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 85
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'TextBox11
         '
@@ -1477,7 +1477,7 @@ Partial Class Form130
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 90
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'Label41
         '
@@ -1485,7 +1485,7 @@ Partial Class Form130
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 91
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Button1
         '
@@ -1493,7 +1493,7 @@ Partial Class Form130
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 92
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'ComboBox5
         '
@@ -1508,7 +1508,7 @@ Partial Class Form130
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 94
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'ComboBox14
         '
@@ -1523,7 +1523,7 @@ Partial Class Form130
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 96
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "رقم الجوال"
         '
         'ComboBox2
         '
@@ -1566,7 +1566,7 @@ Partial Class Form130
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 102
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'TextBox14
         '
@@ -1581,7 +1581,7 @@ Partial Class Form130
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 104
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Panel4
         '
@@ -1602,12 +1602,12 @@ Partial Class Form130
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = ""
         Me.ColumnHeader8.Width = 100
         '
         'ListView5
@@ -1622,12 +1622,12 @@ Partial Class Form130
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'TextBox15

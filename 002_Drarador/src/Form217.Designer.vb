@@ -257,7 +257,7 @@ Partial Class Form217
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox23.TabIndex = 0
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -266,7 +266,7 @@ Partial Class Form217
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 1
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -274,7 +274,7 @@ Partial Class Form217
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 2
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "شراء الترخيص"
         '
         'Label218
         '
@@ -282,7 +282,7 @@ Partial Class Form217
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 3
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -290,7 +290,7 @@ Partial Class Form217
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 4
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -298,7 +298,7 @@ Partial Class Form217
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 5
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -306,7 +306,7 @@ Partial Class Form217
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 6
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'GroupBox22
         '
@@ -316,7 +316,7 @@ Partial Class Form217
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(222, 54)
         Me.GroupBox22.TabIndex = 7
-        Me.GroupBox22.Text = "GroupBox22"
+        Me.GroupBox22.Text = "تأكيد الحفظ"
         Me.GroupBox22.Visible = False
         '
         'Button9
@@ -325,7 +325,7 @@ Partial Class Form217
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 0
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إلغاء"
         '
         'Button8
         '
@@ -333,7 +333,7 @@ Partial Class Form217
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 1
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'ListView3
         '
@@ -348,47 +348,47 @@ Partial Class Form217
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = "ColumnHeader22"
+        Me.ColumnHeader22.Text = ""
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = "ColumnHeader13"
+        Me.ColumnHeader13.Text = ""
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = ""
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = "ColumnHeader16"
+        Me.ColumnHeader16.Text = ""
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = "ColumnHeader17"
+        Me.ColumnHeader17.Text = ""
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "ColumnHeader18"
+        Me.ColumnHeader18.Text = ""
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "ColumnHeader19"
+        Me.ColumnHeader19.Text = ""
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = "ColumnHeader23"
+        Me.ColumnHeader23.Text = ""
         Me.ColumnHeader23.Width = 100
         '
         'ListView2
@@ -404,32 +404,32 @@ Partial Class Form217
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = "ColumnHeader20"
+        Me.ColumnHeader20.Text = ""
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = ""
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = ""
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = "ColumnHeader11"
+        Me.ColumnHeader11.Text = ""
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "ColumnHeader12"
+        Me.ColumnHeader12.Text = ""
         Me.ColumnHeader12.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = "ColumnHeader21"
+        Me.ColumnHeader21.Text = ""
         Me.ColumnHeader21.Width = 100
         '
         'ToolStrip2
@@ -443,17 +443,17 @@ Partial Class Form217
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -463,17 +463,17 @@ Partial Class Form217
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = "رقم الفاتورة"
         '
         'ToolStripComboBox2
         '
@@ -488,22 +488,22 @@ Partial Class Form217
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = "فاتورة جديدة"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ProgressBar1
         '
@@ -524,112 +524,112 @@ Partial Class Form217
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column32
         '
-        Me.Column32.HeaderText = "Column32"
+        Me.Column32.HeaderText = ""
         Me.Column32.Name = "Column32"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = ""
         Me.Column21.Name = "Column21"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "السعر"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "تاريخ الصلاحية"
         Me.Column17.Name = "Column17"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "المستودع"
         Me.Column11.Name = "Column11"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الفرع"
         Me.Column18.Name = "Column18"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = ""
         Me.Column26.Name = "Column26"
         '
         'Column27
         '
-        Me.Column27.HeaderText = "Column27"
+        Me.Column27.HeaderText = "أدنى سعر بيع"
         Me.Column27.Name = "Column27"
         '
         'Column28
         '
-        Me.Column28.HeaderText = "Column28"
+        Me.Column28.HeaderText = "معامل التحويل"
         Me.Column28.Name = "Column28"
         '
         'Column29
         '
-        Me.Column29.HeaderText = "Column29"
+        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
         Me.Column29.Name = "Column29"
         '
         'ToolStrip1
@@ -643,42 +643,42 @@ Partial Class Form217
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "طباعة"
         '
         'ToolStripSplitButton3
         '
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "ToolStripSplitButton3"
+        Me.ToolStripSplitButton3.Text = "الأسعار"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'Label47
         '
@@ -694,7 +694,7 @@ Partial Class Form217
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 15
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label2
         '
@@ -710,7 +710,7 @@ Partial Class Form217
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 17
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Button5
         '
@@ -718,7 +718,7 @@ Partial Class Form217
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 18
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تحديث الأسعار"
         '
         'Panel3
         '
@@ -743,7 +743,7 @@ Partial Class Form217
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'DataGridView2
         '
@@ -757,192 +757,192 @@ Partial Class Form217
         '
         'Column53
         '
-        Me.Column53.HeaderText = "Column53"
+        Me.Column53.HeaderText = "تحديد"
         Me.Column53.Name = "Column53"
         '
         'Column54
         '
-        Me.Column54.HeaderText = "Column54"
+        Me.Column54.HeaderText = "رمز المادة"
         Me.Column54.Name = "Column54"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = "اسم المادة"
         Me.Column30.Name = "Column30"
         '
         'Column50
         '
-        Me.Column50.HeaderText = "Column50"
+        Me.Column50.HeaderText = "اللون"
         Me.Column50.Name = "Column50"
         '
         'Column51
         '
-        Me.Column51.HeaderText = "Column51"
+        Me.Column51.HeaderText = "المصدر"
         Me.Column51.Name = "Column51"
         '
         'Column52
         '
-        Me.Column52.HeaderText = "Column52"
+        Me.Column52.HeaderText = "الوصف"
         Me.Column52.Name = "Column52"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "Column31"
+        Me.Column31.HeaderText = "الوحدة"
         Me.Column31.Name = "Column31"
         '
         'Column33
         '
-        Me.Column33.HeaderText = "Column33"
+        Me.Column33.HeaderText = "باركود 2"
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "Column34"
+        Me.Column34.HeaderText = "وحدة 2"
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "Column35"
+        Me.Column35.HeaderText = "باركود 3"
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "Column36"
+        Me.Column36.HeaderText = "وحدة 3"
         Me.Column36.Name = "Column36"
         '
         'Column37
         '
-        Me.Column37.HeaderText = "Column37"
+        Me.Column37.HeaderText = "الكمية الحالية"
         Me.Column37.Name = "Column37"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.HeaderText = ""
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'Label44
@@ -951,7 +951,7 @@ Partial Class Form217
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 21
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Button3
         '
@@ -959,7 +959,7 @@ Partial Class Form217
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 22
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "بطاقة المادة"
         '
         'Label10
         '
@@ -967,7 +967,7 @@ Partial Class Form217
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 23
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label31
         '
@@ -983,7 +983,7 @@ Partial Class Form217
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 25
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'Label175
         '
@@ -991,7 +991,7 @@ Partial Class Form217
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 26
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'ComboBox5
         '
@@ -1006,7 +1006,7 @@ Partial Class Form217
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 28
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إخفاء"
         '
         'Label24
         '
@@ -1014,7 +1014,7 @@ Partial Class Form217
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 29
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label74
         '
@@ -1022,7 +1022,7 @@ Partial Class Form217
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 30
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Button1
         '
@@ -1030,7 +1030,7 @@ Partial Class Form217
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 31
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'Label40
         '
@@ -1038,7 +1038,7 @@ Partial Class Form217
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 32
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'TextBox5
         '
@@ -1053,7 +1053,7 @@ Partial Class Form217
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 34
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "تاريخ الاستحقاق"
         '
         'DateTimePicker2
         '
@@ -1082,7 +1082,7 @@ Partial Class Form217
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 38
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label6
         '
@@ -1090,7 +1090,7 @@ Partial Class Form217
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 39
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox3
         '
@@ -1113,7 +1113,7 @@ Partial Class Form217
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 42
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'TextBox7
         '
@@ -1128,7 +1128,7 @@ Partial Class Form217
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 44
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label5
         '
@@ -1136,7 +1136,7 @@ Partial Class Form217
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 45
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox2
         '
@@ -1151,7 +1151,7 @@ Partial Class Form217
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 47
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'ListBox2
         '
@@ -1167,7 +1167,7 @@ Partial Class Form217
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 49
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'ComboBox19
         '
@@ -1182,7 +1182,7 @@ Partial Class Form217
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 51
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox10
         '
@@ -1197,7 +1197,7 @@ Partial Class Form217
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 53
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "نوع الفاتورة"
         '
         'Label3
         '
@@ -1213,7 +1213,7 @@ Partial Class Form217
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 55
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "اسم الزبون"
         '
         'PictureBox1
         '
@@ -1231,32 +1231,32 @@ Partial Class Form217
         'ToolStripMenuItem19
         '
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Text = "ToolStripMenuItem19"
+        Me.ToolStripMenuItem19.Text = "المادة"
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = "حركة المادة"
         '
         'ToolStripMenuItem13
         '
         Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Text = "ToolStripMenuItem13"
+        Me.ToolStripMenuItem13.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = "حذف السطر"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = ""
         '
         'ListBox7
         '
@@ -1285,7 +1285,7 @@ Partial Class Form217
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 60
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -1293,7 +1293,7 @@ Partial Class Form217
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 61
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'RadioButton6
         '
@@ -1301,7 +1301,7 @@ Partial Class Form217
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 62
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'Process2
         '
