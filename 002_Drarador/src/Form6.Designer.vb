@@ -258,7 +258,7 @@ Partial Class Form6
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 0
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "تجاهل وإضافة"
         '
         'Button9
         '
@@ -266,7 +266,7 @@ Partial Class Form6
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 1
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "متابعة"
         '
         'Button10
         '
@@ -274,7 +274,7 @@ Partial Class Form6
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 2
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'Button11
         '
@@ -282,7 +282,7 @@ Partial Class Form6
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 3
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -290,7 +290,7 @@ Partial Class Form6
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 4
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -298,7 +298,7 @@ Partial Class Form6
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 5
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -306,7 +306,7 @@ Partial Class Form6
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 6
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'Button15
         '
@@ -314,7 +314,7 @@ Partial Class Form6
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 7
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "الحسابات"
         '
         'Button16
         '
@@ -322,7 +322,7 @@ Partial Class Form6
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 8
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "مسح"
         '
         'Button17
         '
@@ -330,7 +330,7 @@ Partial Class Form6
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 9
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "إغلاق"
         '
         'Button18
         '
@@ -338,7 +338,7 @@ Partial Class Form6
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 10
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "تنفيذ"
         '
         'ProgressBar1
         '
@@ -353,7 +353,7 @@ Partial Class Form6
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 12
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label75
@@ -362,7 +362,7 @@ Partial Class Form6
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 13
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Label77
         '
@@ -370,7 +370,7 @@ Partial Class Form6
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 14
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label76
         '
@@ -378,7 +378,7 @@ Partial Class Form6
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 15
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'Button19
         '
@@ -386,7 +386,7 @@ Partial Class Form6
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 16
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'DomainUpDown1
         '
@@ -402,7 +402,7 @@ Partial Class Form6
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 18
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = "إخفاء القائمة"
         '
         'Label78
         '
@@ -418,7 +418,7 @@ Partial Class Form6
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 20
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "إخفاء القائمة"
         '
         'GroupBox11
         '
@@ -426,7 +426,7 @@ Partial Class Form6
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 21
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -435,7 +435,7 @@ Partial Class Form6
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 22
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -443,7 +443,7 @@ Partial Class Form6
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 23
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -451,7 +451,7 @@ Partial Class Form6
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 24
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'Label82
         '
@@ -459,7 +459,7 @@ Partial Class Form6
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 25
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -467,7 +467,7 @@ Partial Class Form6
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 26
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         '
         'Label84
         '
@@ -475,7 +475,7 @@ Partial Class Form6
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 27
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -483,7 +483,7 @@ Partial Class Form6
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 28
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label87
         '
@@ -491,7 +491,7 @@ Partial Class Form6
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 29
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'Label86
         '
@@ -499,7 +499,7 @@ Partial Class Form6
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 30
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button21
         '
@@ -507,7 +507,7 @@ Partial Class Form6
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 31
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "بحث"
         '
         'Button22
         '
@@ -515,7 +515,7 @@ Partial Class Form6
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 32
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إغلاق"
         '
         'Label83
         '
@@ -523,7 +523,7 @@ Partial Class Form6
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 33
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "إخفاء القائمة"
         '
         'CheckBox1
         '
@@ -531,7 +531,7 @@ Partial Class Form6
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'Label11
         '
@@ -563,7 +563,7 @@ Partial Class Form6
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 38
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -579,7 +579,7 @@ Partial Class Form6
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 40
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'Label5
         '
@@ -587,7 +587,7 @@ Partial Class Form6
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 41
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'Label4
         '
@@ -595,7 +595,7 @@ Partial Class Form6
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 42
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -603,7 +603,7 @@ Partial Class Form6
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 43
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'DataGrid1
         '
@@ -618,7 +618,7 @@ Partial Class Form6
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 45
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إخفاء القائمة"
         '
         'Label27
         '
@@ -626,7 +626,7 @@ Partial Class Form6
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 46
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ"
         '
         'Label26
         '
@@ -634,7 +634,7 @@ Partial Class Form6
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 47
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label25
         '
@@ -642,7 +642,7 @@ Partial Class Form6
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 48
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label24
         '
@@ -650,7 +650,7 @@ Partial Class Form6
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 49
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "حذف"
         '
         'Label22
         '
@@ -658,7 +658,7 @@ Partial Class Form6
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 50
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'ListBox2
         '
@@ -674,7 +674,7 @@ Partial Class Form6
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 52
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "حفظ"
         '
         'GroupBox1
         '
@@ -683,7 +683,7 @@ Partial Class Form6
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 53
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -700,7 +700,7 @@ Partial Class Form6
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 54
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "إغلاق"
         '
         'Label29
         '
@@ -708,7 +708,7 @@ Partial Class Form6
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 55
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "تنفيذ"
         '
         'GroupBox2
         '
@@ -718,7 +718,7 @@ Partial Class Form6
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
         Me.GroupBox2.TabIndex = 56
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -734,7 +734,7 @@ Partial Class Form6
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 1
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "حفظ"
         '
         'ListBox3
         '
@@ -757,7 +757,7 @@ Partial Class Form6
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 59
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "مسح"
         '
         'Label35
         '
@@ -765,7 +765,7 @@ Partial Class Form6
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 60
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "الحسابات"
         '
         'Label34
         '
@@ -773,7 +773,7 @@ Partial Class Form6
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 61
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إخفاء القائمة"
         '
         'TextBox5
         '
@@ -788,7 +788,7 @@ Partial Class Form6
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 63
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "إخفاء القائمة"
         '
         'Label32
         '
@@ -796,7 +796,7 @@ Partial Class Form6
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 64
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "إخفاء القائمة"
         '
         'TextBox6
         '
@@ -811,7 +811,7 @@ Partial Class Form6
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 66
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إخفاء القائمة"
         '
         'GroupBox3
         '
@@ -822,7 +822,7 @@ Partial Class Form6
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 67
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -838,7 +838,7 @@ Partial Class Form6
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 1
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إضافة"
         '
         'ListBox1
         '
@@ -853,7 +853,7 @@ Partial Class Form6
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 68
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إغلاق"
         '
         'Label42
         '
@@ -861,7 +861,7 @@ Partial Class Form6
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 69
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "اختيار"
         '
         'Label37
         '
@@ -869,7 +869,7 @@ Partial Class Form6
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 70
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "طباعة"
         '
         'Label1
         '
@@ -877,7 +877,7 @@ Partial Class Form6
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 71
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "عرض الحسابات"
         '
         'Label2
         '
@@ -885,7 +885,7 @@ Partial Class Form6
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 72
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "إخفاء القائمة"
         '
         'Label38
         '
@@ -893,7 +893,7 @@ Partial Class Form6
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 73
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إخفاء القائمة"
         '
         'DateTimePicker2
         '
@@ -917,7 +917,7 @@ Partial Class Form6
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 76
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'TextBox8
         '
@@ -933,7 +933,7 @@ Partial Class Form6
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 78
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -942,7 +942,7 @@ Partial Class Form6
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -950,7 +950,7 @@ Partial Class Form6
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 79
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -958,7 +958,7 @@ Partial Class Form6
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 80
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -966,7 +966,7 @@ Partial Class Form6
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 81
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -974,7 +974,7 @@ Partial Class Form6
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 82
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -982,7 +982,7 @@ Partial Class Form6
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 83
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'ComboBox19
         '
@@ -1007,12 +1007,12 @@ Partial Class Form6
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "طباعة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "طباعة مباشرة"
         '
         'ComboBox3
         '
@@ -1027,7 +1027,7 @@ Partial Class Form6
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 87
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = ""
         '
         'MenuStrip1
         '
@@ -1040,42 +1040,42 @@ Partial Class Form6
         'ToolStripMenuItem001
         '
         Me.ToolStripMenuItem001.Name = "ToolStripMenuItem001"
-        Me.ToolStripMenuItem001.Text = "ToolStripMenuItem001"
+        Me.ToolStripMenuItem001.Text = ""
         '
         'ToolStripMenuItem01
         '
         Me.ToolStripMenuItem01.Name = "ToolStripMenuItem01"
-        Me.ToolStripMenuItem01.Text = "ToolStripMenuItem01"
+        Me.ToolStripMenuItem01.Text = "حفظ"
         '
         'ToolStripMenuItem02
         '
         Me.ToolStripMenuItem02.Name = "ToolStripMenuItem02"
-        Me.ToolStripMenuItem02.Text = "ToolStripMenuItem02"
+        Me.ToolStripMenuItem02.Text = "حفظ التعديلات"
         '
         'ToolStripMenuItem03
         '
         Me.ToolStripMenuItem03.Name = "ToolStripMenuItem03"
-        Me.ToolStripMenuItem03.Text = "ToolStripMenuItem03"
+        Me.ToolStripMenuItem03.Text = "حذف"
         '
         'ToolStripMenuItem04
         '
         Me.ToolStripMenuItem04.Name = "ToolStripMenuItem04"
-        Me.ToolStripMenuItem04.Text = "ToolStripMenuItem04"
+        Me.ToolStripMenuItem04.Text = "جديد"
         '
         'ToolStripMenuItem05
         '
         Me.ToolStripMenuItem05.Name = "ToolStripMenuItem05"
-        Me.ToolStripMenuItem05.Text = "ToolStripMenuItem05"
+        Me.ToolStripMenuItem05.Text = "طباعة"
         '
         'ToolStripMenuItem06
         '
         Me.ToolStripMenuItem06.Name = "ToolStripMenuItem06"
-        Me.ToolStripMenuItem06.Text = "ToolStripMenuItem06"
+        Me.ToolStripMenuItem06.Text = "حفظ التعديلات"
         '
         'ToolStripMenuItem07
         '
         Me.ToolStripMenuItem07.Name = "ToolStripMenuItem07"
-        Me.ToolStripMenuItem07.Text = "ToolStripMenuItem07"
+        Me.ToolStripMenuItem07.Text = "حفظ"
         '
         'Label19
         '
@@ -1083,7 +1083,7 @@ Partial Class Form6
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 89
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label89
         '
@@ -1091,7 +1091,7 @@ Partial Class Form6
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 90
-        Me.Label89.Text = "Label89"
+        Me.Label89.Text = ""
         '
         'Label91
         '
@@ -1107,7 +1107,7 @@ Partial Class Form6
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 92
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = ""
         '
         'TextBox7
         '
@@ -1129,7 +1129,7 @@ Partial Class Form6
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 95
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = "سند جديد"
         '
         'Label94
         '
@@ -1137,7 +1137,7 @@ Partial Class Form6
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 96
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = ""
         '
         'TextBox9
         '
@@ -1152,7 +1152,7 @@ Partial Class Form6
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 98
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = ""
         '
         'Label17
         '
@@ -1197,7 +1197,7 @@ Partial Class Form6
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 104
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأول"
         '
         'Label15
         '
@@ -1205,7 +1205,7 @@ Partial Class Form6
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 105
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "السابق"
         '
         'Label14
         '
@@ -1213,7 +1213,7 @@ Partial Class Form6
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 106
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "الأخير"
         '
         'Label13
         '
@@ -1221,7 +1221,7 @@ Partial Class Form6
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 107
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "التالي"
         '
         'Label12
         '
@@ -1237,7 +1237,7 @@ Partial Class Form6
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 109
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -1245,7 +1245,7 @@ Partial Class Form6
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 110
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'GroupBox4
         '
@@ -1253,7 +1253,7 @@ Partial Class Form6
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 111
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label45
         '
@@ -1261,7 +1261,7 @@ Partial Class Form6
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 112
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "إغلاق"
         '
         'Label46
         '
@@ -1269,7 +1269,7 @@ Partial Class Form6
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 113
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label47
         '
@@ -1277,7 +1277,7 @@ Partial Class Form6
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 114
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'GroupBox5
         '
@@ -1286,7 +1286,7 @@ Partial Class Form6
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 115
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label50
@@ -1303,7 +1303,7 @@ Partial Class Form6
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 116
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "إغلاق"
         '
         'Label51
         '
@@ -1311,7 +1311,7 @@ Partial Class Form6
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 117
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'GroupBox6
         '
@@ -1319,7 +1319,7 @@ Partial Class Form6
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 118
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label52
@@ -1328,7 +1328,7 @@ Partial Class Form6
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 119
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "متابعة"
         '
         'Label53
         '
@@ -1336,7 +1336,7 @@ Partial Class Form6
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 120
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = "تجاهل وإضافة"
         '
         'Label54
         '
@@ -1344,7 +1344,7 @@ Partial Class Form6
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 121
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'Label55
         '
@@ -1352,7 +1352,7 @@ Partial Class Form6
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 122
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'GroupBox7
         '
@@ -1360,7 +1360,7 @@ Partial Class Form6
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 123
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label56
@@ -1369,7 +1369,7 @@ Partial Class Form6
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 124
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = "إلغاء"
         '
         'Label57
         '
@@ -1377,7 +1377,7 @@ Partial Class Form6
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 125
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = "تجاهل وتعديل"
         '
         'Label58
         '
@@ -1385,7 +1385,7 @@ Partial Class Form6
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 126
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'Label59
         '
@@ -1393,7 +1393,7 @@ Partial Class Form6
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 127
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'Label44
         '
@@ -1401,7 +1401,7 @@ Partial Class Form6
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 128
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "إغلاق"
         '
         'ListBox4
         '
@@ -1423,7 +1423,7 @@ Partial Class Form6
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 131
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Label48
@@ -1432,7 +1432,7 @@ Partial Class Form6
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 132
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "إغلاق"
         '
         'Label60
         '
@@ -1440,7 +1440,7 @@ Partial Class Form6
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 133
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "إلغاء"
         '
         'Label61
         '
@@ -1448,7 +1448,7 @@ Partial Class Form6
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 134
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label62
         '
@@ -1456,7 +1456,7 @@ Partial Class Form6
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 135
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'ListBox6
         '
@@ -1479,7 +1479,7 @@ Partial Class Form6
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox10.TabIndex = 138
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label63
@@ -1488,7 +1488,7 @@ Partial Class Form6
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 0
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "تجاهل وإضافة"
         '
         'Label72
         '
@@ -1496,7 +1496,7 @@ Partial Class Form6
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 139
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = "إغلاق"
         '
         'Label68
         '
@@ -1536,7 +1536,7 @@ Partial Class Form6
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 144
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -1544,7 +1544,7 @@ Partial Class Form6
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 145
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Label65
         '
@@ -1552,7 +1552,7 @@ Partial Class Form6
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 146
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label64
         '
@@ -1560,7 +1560,7 @@ Partial Class Form6
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 147
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label73
         '
@@ -1576,7 +1576,7 @@ Partial Class Form6
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 149
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'ListBox8
         '
@@ -1591,7 +1591,7 @@ Partial Class Form6
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 151
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "تجاهل وإضافة"
         '
         'Button2
         '
@@ -1599,7 +1599,7 @@ Partial Class Form6
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 152
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button3
         '
@@ -1607,7 +1607,7 @@ Partial Class Form6
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 153
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "إلغاء"
         '
         'Button4
         '
@@ -1615,7 +1615,7 @@ Partial Class Form6
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 154
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إغلاق"
         '
         'Button5
         '
@@ -1623,7 +1623,7 @@ Partial Class Form6
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 155
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تجاهل وتعديل"
         '
         'Button6
         '
@@ -1631,7 +1631,7 @@ Partial Class Form6
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 156
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -1639,7 +1639,7 @@ Partial Class Form6
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 157
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'ToolTip1
         '

@@ -233,7 +233,7 @@ Partial Class Form8
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 0
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -241,7 +241,7 @@ Partial Class Form8
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 1
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         '
         'Label84
         '
@@ -249,7 +249,7 @@ Partial Class Form8
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 2
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "بحث"
         '
         'Label85
         '
@@ -257,7 +257,7 @@ Partial Class Form8
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 3
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label87
         '
@@ -265,7 +265,7 @@ Partial Class Form8
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 4
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'Label86
         '
@@ -273,7 +273,7 @@ Partial Class Form8
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 5
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button21
         '
@@ -281,7 +281,7 @@ Partial Class Form8
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 6
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "بحث"
         '
         'Button22
         '
@@ -289,7 +289,7 @@ Partial Class Form8
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 7
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إغلاق"
         '
         'DateTimePicker1
         '
@@ -350,7 +350,7 @@ Partial Class Form8
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 15
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = "سند جديد"
         '
         'Label63
         '
@@ -508,7 +508,7 @@ Partial Class Form8
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 36
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label24
         '
@@ -516,7 +516,7 @@ Partial Class Form8
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 37
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "حذف"
         '
         'Label21
         '
@@ -524,7 +524,7 @@ Partial Class Form8
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 38
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "حفظ"
         '
         'Label37
         '
@@ -532,7 +532,7 @@ Partial Class Form8
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 39
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "طباعة"
         '
         'GroupBox23
         '
@@ -541,7 +541,7 @@ Partial Class Form8
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 40
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -550,7 +550,7 @@ Partial Class Form8
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'CheckBox1
         '
@@ -558,7 +558,7 @@ Partial Class Form8
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 41
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'TextBox6
         '
@@ -588,7 +588,7 @@ Partial Class Form8
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 45
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إغلاق"
         '
         'Label39
         '
@@ -596,7 +596,7 @@ Partial Class Form8
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 46
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -604,7 +604,7 @@ Partial Class Form8
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 47
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Label47
         '
@@ -612,7 +612,7 @@ Partial Class Form8
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 48
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'GroupBox5
         '
@@ -621,7 +621,7 @@ Partial Class Form8
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 49
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label49
@@ -638,7 +638,7 @@ Partial Class Form8
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 50
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "إغلاق"
         '
         'Label50
         '
@@ -646,7 +646,7 @@ Partial Class Form8
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 51
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'GroupBox6
         '
@@ -654,7 +654,7 @@ Partial Class Form8
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 52
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label2
@@ -663,7 +663,7 @@ Partial Class Form8
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 53
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "متابعة"
         '
         'Label51
         '
@@ -671,7 +671,7 @@ Partial Class Form8
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 54
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "طباعة السند"
         '
         'Label52
         '
@@ -679,7 +679,7 @@ Partial Class Form8
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 55
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -687,7 +687,7 @@ Partial Class Form8
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 56
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'GroupBox7
         '
@@ -695,7 +695,7 @@ Partial Class Form8
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 57
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -704,7 +704,7 @@ Partial Class Form8
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 58
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -712,7 +712,7 @@ Partial Class Form8
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 59
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "تنفيذ"
         '
         'Label56
         '
@@ -720,7 +720,7 @@ Partial Class Form8
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 60
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -728,7 +728,7 @@ Partial Class Form8
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 61
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -736,7 +736,7 @@ Partial Class Form8
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 62
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إلغاء"
         '
         'Button5
         '
@@ -744,7 +744,7 @@ Partial Class Form8
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 63
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تنفيذ"
         '
         'Button6
         '
@@ -752,7 +752,7 @@ Partial Class Form8
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 64
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -760,7 +760,7 @@ Partial Class Form8
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 65
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'Button8
         '
@@ -768,7 +768,7 @@ Partial Class Form8
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 66
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "طباعة السند"
         '
         'Button9
         '
@@ -776,7 +776,7 @@ Partial Class Form8
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 67
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "متابعة"
         '
         'Button10
         '
@@ -784,7 +784,7 @@ Partial Class Form8
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 68
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'Button11
         '
@@ -792,7 +792,7 @@ Partial Class Form8
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 69
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -800,7 +800,7 @@ Partial Class Form8
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 70
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -808,7 +808,7 @@ Partial Class Form8
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 71
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -816,7 +816,7 @@ Partial Class Form8
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 72
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'Button17
         '
@@ -824,7 +824,7 @@ Partial Class Form8
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 73
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "إغلاق"
         '
         'Button18
         '
@@ -832,7 +832,7 @@ Partial Class Form8
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 74
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = ""
         '
         'ProgressBar1
         '
@@ -847,7 +847,7 @@ Partial Class Form8
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 76
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -856,7 +856,7 @@ Partial Class Form8
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 77
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -864,7 +864,7 @@ Partial Class Form8
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 78
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -872,7 +872,7 @@ Partial Class Form8
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 79
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -880,7 +880,7 @@ Partial Class Form8
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 80
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'DomainUpDown1
         '
@@ -896,7 +896,7 @@ Partial Class Form8
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 82
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'Label78
         '
@@ -912,7 +912,7 @@ Partial Class Form8
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 84
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
@@ -920,7 +920,7 @@ Partial Class Form8
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 85
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         '
         'Label80
         '
@@ -928,7 +928,7 @@ Partial Class Form8
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 86
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -936,7 +936,7 @@ Partial Class Form8
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 87
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -944,7 +944,7 @@ Partial Class Form8
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 88
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'MenuStrip1
         '
@@ -957,42 +957,42 @@ Partial Class Form8
         'ToolStripMenuItem01
         '
         Me.ToolStripMenuItem01.Name = "ToolStripMenuItem01"
-        Me.ToolStripMenuItem01.Text = "ToolStripMenuItem01"
+        Me.ToolStripMenuItem01.Text = "حفظ"
         '
         'ToolStripMenuItem02
         '
         Me.ToolStripMenuItem02.Name = "ToolStripMenuItem02"
-        Me.ToolStripMenuItem02.Text = "ToolStripMenuItem02"
+        Me.ToolStripMenuItem02.Text = "حفظ التعديلات"
         '
         'ToolStripMenuItem03
         '
         Me.ToolStripMenuItem03.Name = "ToolStripMenuItem03"
-        Me.ToolStripMenuItem03.Text = "ToolStripMenuItem03"
+        Me.ToolStripMenuItem03.Text = "حذف"
         '
         'ToolStripMenuItem05
         '
         Me.ToolStripMenuItem05.Name = "ToolStripMenuItem05"
-        Me.ToolStripMenuItem05.Text = "ToolStripMenuItem05"
+        Me.ToolStripMenuItem05.Text = "طباعة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "طباعة مباشرة"
         '
         'ToolStripMenuItem06
         '
         Me.ToolStripMenuItem06.Name = "ToolStripMenuItem06"
-        Me.ToolStripMenuItem06.Text = "ToolStripMenuItem06"
+        Me.ToolStripMenuItem06.Text = "حفظ التعديلات"
         '
         'ToolStripMenuItem04
         '
         Me.ToolStripMenuItem04.Name = "ToolStripMenuItem04"
-        Me.ToolStripMenuItem04.Text = "ToolStripMenuItem04"
+        Me.ToolStripMenuItem04.Text = "جديد"
         '
         'ToolStripMenuItem07
         '
         Me.ToolStripMenuItem07.Name = "ToolStripMenuItem07"
-        Me.ToolStripMenuItem07.Text = "ToolStripMenuItem07"
+        Me.ToolStripMenuItem07.Text = "حفظ"
         '
         'Label15
         '
@@ -1000,7 +1000,7 @@ Partial Class Form8
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 90
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "الأول"
         '
         'Label13
         '
@@ -1008,7 +1008,7 @@ Partial Class Form8
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 91
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "السابق"
         '
         'Label14
         '
@@ -1016,7 +1016,7 @@ Partial Class Form8
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 92
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "التالي"
         '
         'Label16
         '
@@ -1024,7 +1024,7 @@ Partial Class Form8
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 93
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأخير"
         '
         'PictureBox1
         '
@@ -1039,7 +1039,7 @@ Partial Class Form8
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 95
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "عرض الحسابات"
         '
         'GroupBox4
         '
@@ -1047,7 +1047,7 @@ Partial Class Form8
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 96
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label71
         '
@@ -1055,7 +1055,7 @@ Partial Class Form8
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 97
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = "بحث"
         '
         'Label29
         '
@@ -1063,7 +1063,7 @@ Partial Class Form8
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 98
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label30
         '
@@ -1071,7 +1071,7 @@ Partial Class Form8
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 99
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "إغلاق"
         '
         'Label1
         '
@@ -1079,7 +1079,7 @@ Partial Class Form8
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 100
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'Label42
         '
@@ -1087,7 +1087,7 @@ Partial Class Form8
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 101
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "اختيار"
         '
         'Label43
         '
@@ -1095,7 +1095,7 @@ Partial Class Form8
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 102
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إغلاق"
         '
         'Label4
         '
@@ -1103,7 +1103,7 @@ Partial Class Form8
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 103
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label5
         '
@@ -1111,7 +1111,7 @@ Partial Class Form8
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 104
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'Label8
         '
@@ -1119,7 +1119,7 @@ Partial Class Form8
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 105
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -1127,7 +1127,7 @@ Partial Class Form8
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 106
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'Button51
         '
@@ -1135,7 +1135,7 @@ Partial Class Form8
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 107
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "اتصل بنا"
         '
         'GroupBox3
         '
@@ -1146,7 +1146,7 @@ Partial Class Form8
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
         Me.GroupBox3.TabIndex = 108
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1169,23 +1169,23 @@ Partial Class Form8
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 2
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إضافة"
         '
         'MenuItem3
         '
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "إضافة"
         '
         'MenuItem7
         '
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = "حفظ"
         '
         'MenuItem2
         '
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem4
         '
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'GroupBox1
         '
@@ -1194,7 +1194,7 @@ Partial Class Form8
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 109
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -1211,7 +1211,7 @@ Partial Class Form8
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 110
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label27
         '
@@ -1219,7 +1219,7 @@ Partial Class Form8
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 111
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ"
         '
         'GroupBox2
         '
@@ -1227,7 +1227,7 @@ Partial Class Form8
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 112
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'Label7
@@ -1236,7 +1236,7 @@ Partial Class Form8
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 113
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Label64
         '
@@ -1244,7 +1244,7 @@ Partial Class Form8
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 114
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'ToolTip1
         '

@@ -12,7 +12,8 @@ Public Class CaptionsTests
     Private Shared ReadOnly Captioned As String() = {
         "Form4", "Form10", "Form13", "Form39", "Form43", "Form77", "Form79", "Form80", "Form81", "Form103",
         "Form113", "Form115", "Form130", "Form143", "Form144", "Form149", "Form151", "Form152", "Form167", "Form176",
-        "Form177", "Form184", "Form217", "Form241", "Form251", "form253", "Form263"}
+        "Form177", "Form184", "Form217", "Form241", "Form251", "form253", "Form263", "Form74", "Form148",
+        "Form8", "Form6"}
 
     ' A screen opened as the screens test opens it shows, on no button, label, box, tool-strip or menu item, tab or
     ' grid column, the control's own name ("ToolStripButton2", "Label14", "Column4") as its text.
