@@ -216,7 +216,7 @@ Partial Class Form14
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 0
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -224,7 +224,7 @@ Partial Class Form14
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 1
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -232,7 +232,7 @@ Partial Class Form14
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 2
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -240,7 +240,7 @@ Partial Class Form14
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 3
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'DomainUpDown1
         '
@@ -256,7 +256,7 @@ Partial Class Form14
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 5
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = "إخفاء القائمة"
         '
         'Label78
         '
@@ -272,7 +272,7 @@ Partial Class Form14
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 7
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "إخفاء القائمة"
         '
         'GroupBox11
         '
@@ -280,7 +280,7 @@ Partial Class Form14
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 8
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -289,7 +289,7 @@ Partial Class Form14
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 9
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -297,7 +297,7 @@ Partial Class Form14
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 10
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -305,7 +305,7 @@ Partial Class Form14
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 11
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'Label82
         '
@@ -313,7 +313,7 @@ Partial Class Form14
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 12
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -321,7 +321,7 @@ Partial Class Form14
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 13
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         '
         'Label84
         '
@@ -329,7 +329,7 @@ Partial Class Form14
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 14
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -337,7 +337,7 @@ Partial Class Form14
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 15
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label87
         '
@@ -345,7 +345,7 @@ Partial Class Form14
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 16
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'Label86
         '
@@ -353,7 +353,7 @@ Partial Class Form14
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 17
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button21
         '
@@ -361,7 +361,7 @@ Partial Class Form14
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 18
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "إضافة"
         '
         'Button22
         '
@@ -369,7 +369,7 @@ Partial Class Form14
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 19
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إغلاق"
         '
         'Label83
         '
@@ -377,7 +377,7 @@ Partial Class Form14
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 20
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "إخفاء القائمة"
         '
         'DateTimePicker1
         '
@@ -394,7 +394,7 @@ Partial Class Form14
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 22
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'GroupBox23
         '
@@ -403,7 +403,7 @@ Partial Class Form14
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 23
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -412,7 +412,7 @@ Partial Class Form14
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -420,7 +420,7 @@ Partial Class Form14
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 24
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -428,7 +428,7 @@ Partial Class Form14
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 25
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -436,7 +436,7 @@ Partial Class Form14
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 26
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -444,7 +444,7 @@ Partial Class Form14
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 27
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -452,7 +452,7 @@ Partial Class Form14
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 28
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'ComboBox19
         '
@@ -474,7 +474,7 @@ Partial Class Form14
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 31
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ"
         '
         'Label26
         '
@@ -482,7 +482,7 @@ Partial Class Form14
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 32
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label25
         '
@@ -490,7 +490,7 @@ Partial Class Form14
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 33
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label24
         '
@@ -498,7 +498,7 @@ Partial Class Form14
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 34
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "حذف"
         '
         'Label23
         '
@@ -506,7 +506,7 @@ Partial Class Form14
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 35
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إخفاء القائمة"
         '
         'Label20
         '
@@ -514,7 +514,7 @@ Partial Class Form14
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 36
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "حفظ"
         '
         'Label21
         '
@@ -522,7 +522,7 @@ Partial Class Form14
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 37
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "الحساب"
         '
         'Label17
         '
@@ -546,7 +546,7 @@ Partial Class Form14
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 40
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "إخفاء القائمة"
         '
         'TextBox3
         '
@@ -568,7 +568,7 @@ Partial Class Form14
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 43
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأخير"
         '
         'Label15
         '
@@ -576,7 +576,7 @@ Partial Class Form14
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 44
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "الأول"
         '
         'Label14
         '
@@ -584,7 +584,7 @@ Partial Class Form14
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 45
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "التالي"
         '
         'Label13
         '
@@ -592,7 +592,7 @@ Partial Class Form14
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 46
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "السابق"
         '
         'Label12
         '
@@ -632,7 +632,7 @@ Partial Class Form14
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 51
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -648,7 +648,7 @@ Partial Class Form14
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 53
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'Label5
         '
@@ -656,7 +656,7 @@ Partial Class Form14
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 54
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'Label4
         '
@@ -664,7 +664,7 @@ Partial Class Form14
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 55
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -672,7 +672,7 @@ Partial Class Form14
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 56
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'DataGrid1
         '
@@ -696,7 +696,7 @@ Partial Class Form14
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 59
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -713,7 +713,7 @@ Partial Class Form14
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 60
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "إغلاق"
         '
         'Label29
         '
@@ -721,7 +721,7 @@ Partial Class Form14
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 61
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "تنفيذ"
         '
         'GroupBox2
         '
@@ -731,7 +731,7 @@ Partial Class Form14
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
         Me.GroupBox2.TabIndex = 62
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -769,7 +769,7 @@ Partial Class Form14
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 65
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "مسح"
         '
         'Label35
         '
@@ -777,7 +777,7 @@ Partial Class Form14
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 66
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "الحسابات"
         '
         'Label31
         '
@@ -785,7 +785,7 @@ Partial Class Form14
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 67
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إخفاء القائمة"
         '
         'TextBox5
         '
@@ -800,7 +800,7 @@ Partial Class Form14
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 69
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "إخفاء القائمة"
         '
         'Label37
         '
@@ -808,7 +808,7 @@ Partial Class Form14
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 70
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "إخفاء القائمة"
         '
         'Label38
         '
@@ -816,7 +816,7 @@ Partial Class Form14
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 71
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "إخفاء القائمة"
         '
         'GroupBox3
         '
@@ -827,7 +827,7 @@ Partial Class Form14
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 72
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -843,7 +843,7 @@ Partial Class Form14
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 1
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إضافة"
         '
         'ListBox1
         '
@@ -858,7 +858,7 @@ Partial Class Form14
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 73
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إغلاق"
         '
         'Label42
         '
@@ -866,7 +866,7 @@ Partial Class Form14
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 74
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "اختيار"
         '
         'MainMenu1
         '
@@ -875,42 +875,42 @@ Partial Class Form14
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = "طباعة"
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 1
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 2
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 3
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 4
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = "جديد"
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 5
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = "حفظ"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 6
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "إلغاء"
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 7
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = "حفظ"
         '
         'Label40
         '
@@ -918,7 +918,7 @@ Partial Class Form14
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 75
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "طباعة"
         '
         'Label44
         '
@@ -926,7 +926,7 @@ Partial Class Form14
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 76
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Label1
         '
@@ -934,7 +934,7 @@ Partial Class Form14
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 77
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'DateTimePicker2
         '
@@ -949,7 +949,7 @@ Partial Class Form14
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 79
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "إخفاء القائمة"
         '
         'Label22
         '
@@ -957,7 +957,7 @@ Partial Class Form14
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 80
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "بحث"
         '
         'Label33
         '
@@ -965,7 +965,7 @@ Partial Class Form14
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 81
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "إخفاء القائمة"
         '
         'Label34
         '
@@ -973,7 +973,7 @@ Partial Class Form14
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 82
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'GroupBox4
         '
@@ -981,7 +981,7 @@ Partial Class Form14
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 83
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label45
         '
@@ -989,7 +989,7 @@ Partial Class Form14
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 84
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "إغلاق"
         '
         'Label46
         '
@@ -997,7 +997,7 @@ Partial Class Form14
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 85
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label47
         '
@@ -1005,7 +1005,7 @@ Partial Class Form14
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 86
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'GroupBox5
         '
@@ -1015,7 +1015,7 @@ Partial Class Form14
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox5.TabIndex = 87
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label50
@@ -1032,7 +1032,7 @@ Partial Class Form14
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 1
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = ""
         '
         'Label48
         '
@@ -1040,7 +1040,7 @@ Partial Class Form14
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 88
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "إغلاق"
         '
         'Label49
         '
@@ -1048,7 +1048,7 @@ Partial Class Form14
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 89
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'GroupBox6
         '
@@ -1056,7 +1056,7 @@ Partial Class Form14
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 90
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label39
@@ -1065,7 +1065,7 @@ Partial Class Form14
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 91
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "متابعة"
         '
         'Label51
         '
@@ -1073,7 +1073,7 @@ Partial Class Form14
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 92
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "تجاهل وإضافة"
         '
         'Label52
         '
@@ -1081,7 +1081,7 @@ Partial Class Form14
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 93
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -1089,7 +1089,7 @@ Partial Class Form14
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 94
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'GroupBox7
         '
@@ -1097,7 +1097,7 @@ Partial Class Form14
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 95
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -1106,7 +1106,7 @@ Partial Class Form14
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 96
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -1114,7 +1114,7 @@ Partial Class Form14
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 97
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'Label56
         '
@@ -1122,7 +1122,7 @@ Partial Class Form14
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 98
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -1130,7 +1130,7 @@ Partial Class Form14
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 99
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -1138,7 +1138,7 @@ Partial Class Form14
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 100
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'ListBox4
         '
@@ -1168,7 +1168,7 @@ Partial Class Form14
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 104
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Button3
@@ -1177,7 +1177,7 @@ Partial Class Form14
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 0
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = ""
         '
         'Label59
         '
@@ -1185,7 +1185,7 @@ Partial Class Form14
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 105
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'Label60
         '
@@ -1193,7 +1193,7 @@ Partial Class Form14
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 106
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "إلغاء"
         '
         'Label61
         '
@@ -1201,7 +1201,7 @@ Partial Class Form14
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 107
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label62
         '
@@ -1209,7 +1209,7 @@ Partial Class Form14
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 108
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'ListBox7
         '
@@ -1238,7 +1238,7 @@ Partial Class Form14
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 112
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label72
@@ -1247,7 +1247,7 @@ Partial Class Form14
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 113
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = ""
         '
         'Label68
         '
@@ -1287,7 +1287,7 @@ Partial Class Form14
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 118
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -1295,7 +1295,7 @@ Partial Class Form14
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 119
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Label65
         '
@@ -1303,7 +1303,7 @@ Partial Class Form14
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 120
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label64
         '
@@ -1311,7 +1311,7 @@ Partial Class Form14
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 121
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label63
         '
@@ -1319,7 +1319,7 @@ Partial Class Form14
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 122
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'Label73
         '
@@ -1335,7 +1335,7 @@ Partial Class Form14
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 124
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Button1
         '
@@ -1343,7 +1343,7 @@ Partial Class Form14
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 125
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = ""
         '
         'Button2
         '
@@ -1351,7 +1351,7 @@ Partial Class Form14
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 126
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = ""
         '
         'Button4
         '
@@ -1359,7 +1359,7 @@ Partial Class Form14
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 127
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = ""
         '
         'Button5
         '
@@ -1367,7 +1367,7 @@ Partial Class Form14
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 128
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = ""
         '
         'Button6
         '
@@ -1375,7 +1375,7 @@ Partial Class Form14
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 129
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = ""
         '
         'Button7
         '
@@ -1383,7 +1383,7 @@ Partial Class Form14
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 130
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = ""
         '
         'Button8
         '
@@ -1391,7 +1391,7 @@ Partial Class Form14
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 131
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = ""
         '
         'Button9
         '
@@ -1399,7 +1399,7 @@ Partial Class Form14
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 132
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = ""
         '
         'Button11
         '
@@ -1407,7 +1407,7 @@ Partial Class Form14
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 133
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = ""
         '
         'Button12
         '
@@ -1415,7 +1415,7 @@ Partial Class Form14
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 134
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = ""
         '
         'Button13
         '
@@ -1423,7 +1423,7 @@ Partial Class Form14
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 135
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = ""
         '
         'Button14
         '
@@ -1431,7 +1431,7 @@ Partial Class Form14
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 136
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = ""
         '
         'Button15
         '
@@ -1439,7 +1439,7 @@ Partial Class Form14
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 137
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = ""
         '
         'Button16
         '
@@ -1447,7 +1447,7 @@ Partial Class Form14
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 138
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = ""
         '
         'Button17
         '
@@ -1455,7 +1455,7 @@ Partial Class Form14
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 139
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = ""
         '
         'Button18
         '
@@ -1463,7 +1463,7 @@ Partial Class Form14
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 140
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = ""
         '
         'ProgressBar1
         '
@@ -1478,7 +1478,7 @@ Partial Class Form14
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 142
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'ToolTip1

@@ -234,7 +234,7 @@ Partial Class Form20
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 1
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'Label78
         '
@@ -250,7 +250,7 @@ Partial Class Form20
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 3
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'Label52
         '
@@ -258,7 +258,7 @@ Partial Class Form20
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 4
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "إخفاء القائمة"
         '
         'Label53
         '
@@ -266,7 +266,7 @@ Partial Class Form20
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 5
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = "حذف"
         '
         'GroupBox11
         '
@@ -275,7 +275,7 @@ Partial Class Form20
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox11.TabIndex = 6
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label56
@@ -284,7 +284,7 @@ Partial Class Form20
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 0
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label54
         '
@@ -292,7 +292,7 @@ Partial Class Form20
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 7
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -300,7 +300,7 @@ Partial Class Form20
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 8
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "حذف"
         '
         'Label57
         '
@@ -308,7 +308,7 @@ Partial Class Form20
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 9
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Button18
         '
@@ -316,7 +316,7 @@ Partial Class Form20
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 10
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "إغلاق"
         '
         'Button17
         '
@@ -324,7 +324,7 @@ Partial Class Form20
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 11
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "حذف"
         '
         'Label10
         '
@@ -332,7 +332,7 @@ Partial Class Form20
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 12
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "حفظ"
         '
         'TextBox7
         '
@@ -372,7 +372,7 @@ Partial Class Form20
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 17
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'DateTimePicker2
         '
@@ -394,7 +394,7 @@ Partial Class Form20
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 20
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "بحث"
         '
         'Label61
         '
@@ -402,7 +402,7 @@ Partial Class Form20
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 21
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'PictureBox1
         '
@@ -420,17 +420,17 @@ Partial Class Form20
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = ""
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = ""
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = ""
         '
         'ToolStripSeparator1
         '
@@ -440,12 +440,12 @@ Partial Class Form20
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = ""
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = ""
         '
         'Label8
         '
@@ -499,7 +499,7 @@ Partial Class Form20
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 29
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "طباعة"
         '
         'Label11
         '
@@ -507,7 +507,7 @@ Partial Class Form20
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 30
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "حفظ التعديلات"
         '
         'TextBox2
         '
@@ -523,7 +523,7 @@ Partial Class Form20
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 32
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label33
@@ -532,7 +532,7 @@ Partial Class Form20
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 0
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'GroupBox6
         '
@@ -541,7 +541,7 @@ Partial Class Form20
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox6.TabIndex = 33
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label37
@@ -550,7 +550,7 @@ Partial Class Form20
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 0
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label21
         '
@@ -558,7 +558,7 @@ Partial Class Form20
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 34
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "إغلاق"
         '
         'Label20
         '
@@ -566,7 +566,7 @@ Partial Class Form20
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 35
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "دليل الحسابات"
         '
         'Label25
         '
@@ -574,7 +574,7 @@ Partial Class Form20
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 36
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "إغلاق"
         '
         'Label23
         '
@@ -582,7 +582,7 @@ Partial Class Form20
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 37
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "اختيار"
         '
         'Label24
         '
@@ -590,7 +590,7 @@ Partial Class Form20
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 38
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "إضافة"
         '
         'GroupBox3
         '
@@ -598,7 +598,7 @@ Partial Class Form20
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox3.TabIndex = 39
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         '
         'Label28
         '
@@ -606,7 +606,7 @@ Partial Class Form20
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 40
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "إغلاق"
         '
         'GroupBox4
         '
@@ -615,7 +615,7 @@ Partial Class Form20
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 41
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         Me.GroupBox4.Visible = False
         '
         'Label30
@@ -632,7 +632,7 @@ Partial Class Form20
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 42
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إغلاق"
         '
         'Label35
         '
@@ -640,7 +640,7 @@ Partial Class Form20
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 43
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "إغلاق"
         '
         'Label34
         '
@@ -648,7 +648,7 @@ Partial Class Form20
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 44
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إضافة"
         '
         'Label39
         '
@@ -656,7 +656,7 @@ Partial Class Form20
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 45
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "إلغاء"
         '
         'ListBox2
         '
@@ -674,7 +674,7 @@ Partial Class Form20
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox2.TabIndex = 47
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox5
@@ -697,7 +697,7 @@ Partial Class Form20
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 48
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'Label38
         '
@@ -705,7 +705,7 @@ Partial Class Form20
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 49
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "حذف"
         '
         'Label41
         '
@@ -713,7 +713,7 @@ Partial Class Form20
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 50
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'GroupBox7
         '
@@ -721,7 +721,7 @@ Partial Class Form20
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 51
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label42
@@ -730,7 +730,7 @@ Partial Class Form20
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 52
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label44
         '
@@ -738,7 +738,7 @@ Partial Class Form20
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 53
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "إغلاق"
         '
         'Label43
         '
@@ -746,7 +746,7 @@ Partial Class Form20
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 54
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "حفظ"
         '
         'Label45
         '
@@ -754,7 +754,7 @@ Partial Class Form20
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 55
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'ListBox3
         '
@@ -798,7 +798,7 @@ Partial Class Form20
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 61
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Button2
@@ -807,7 +807,7 @@ Partial Class Form20
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Label47
         '
@@ -815,7 +815,7 @@ Partial Class Form20
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 62
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "إغلاق"
         '
         'Label46
         '
@@ -823,7 +823,7 @@ Partial Class Form20
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 63
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label48
         '
@@ -831,7 +831,7 @@ Partial Class Form20
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 64
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'GroupBox9
         '
@@ -839,7 +839,7 @@ Partial Class Form20
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 65
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label49
@@ -848,7 +848,7 @@ Partial Class Form20
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 66
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "إضافة حساب جديد"
         '
         'Label50
         '
@@ -856,7 +856,7 @@ Partial Class Form20
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 67
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -864,7 +864,7 @@ Partial Class Form20
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 68
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Button1
         '
@@ -872,7 +872,7 @@ Partial Class Form20
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 69
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة حساب جديد"
         '
         'Button3
         '
@@ -880,7 +880,7 @@ Partial Class Form20
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 70
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "حفظ"
         '
         'Button4
         '
@@ -888,7 +888,7 @@ Partial Class Form20
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 71
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إغلاق"
         '
         'Button5
         '
@@ -896,7 +896,7 @@ Partial Class Form20
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 72
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "حذف"
         '
         'Button6
         '
@@ -904,7 +904,7 @@ Partial Class Form20
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 73
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -912,7 +912,7 @@ Partial Class Form20
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 74
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'Button8
         '
@@ -920,7 +920,7 @@ Partial Class Form20
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 75
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "إضافة"
         '
         'Button9
         '
@@ -928,7 +928,7 @@ Partial Class Form20
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 76
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إغلاق"
         '
         'Button10
         '
@@ -936,7 +936,7 @@ Partial Class Form20
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 77
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'Button11
         '
@@ -944,7 +944,7 @@ Partial Class Form20
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 78
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -952,7 +952,7 @@ Partial Class Form20
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 79
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -960,7 +960,7 @@ Partial Class Form20
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 80
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -968,7 +968,7 @@ Partial Class Form20
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 81
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'Button15
         '
@@ -976,7 +976,7 @@ Partial Class Form20
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 82
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "دليل الحسابات"
         '
         'Button16
         '
@@ -984,7 +984,7 @@ Partial Class Form20
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 83
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "إغلاق"
         '
         'ProgressBar1
         '
@@ -999,7 +999,7 @@ Partial Class Form20
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 85
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label77
@@ -1008,7 +1008,7 @@ Partial Class Form20
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 86
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -1016,7 +1016,7 @@ Partial Class Form20
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 87
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -1024,7 +1024,7 @@ Partial Class Form20
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 88
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -1032,7 +1032,7 @@ Partial Class Form20
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 89
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'MainMenu1
         '
@@ -1041,37 +1041,37 @@ Partial Class Form20
         'MenuItem6
         '
         Me.MenuItem6.Index = 0
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = "إغلاق"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 1
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "دليل الحسابات"
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 2
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = "حفظ"
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 3
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 4
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = "طباعة"
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 5
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 6
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'PictureBox2
         '
@@ -1086,7 +1086,7 @@ Partial Class Form20
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 91
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "إخفاء القائمة"
         '
         'Label26
         '
@@ -1094,7 +1094,7 @@ Partial Class Form20
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 92
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label29
         '
@@ -1102,7 +1102,7 @@ Partial Class Form20
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 93
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label32
         '
@@ -1110,7 +1110,7 @@ Partial Class Form20
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 94
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label36
         '
@@ -1118,7 +1118,7 @@ Partial Class Form20
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 95
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'TextBox4
         '
@@ -1133,7 +1133,7 @@ Partial Class Form20
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 97
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "إخفاء القائمة"
         '
         'Label16
         '
@@ -1141,7 +1141,7 @@ Partial Class Form20
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 98
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "إخفاء القائمة"
         '
         'Label17
         '
@@ -1149,7 +1149,7 @@ Partial Class Form20
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 99
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "إخفاء القائمة"
         '
         'Label18
         '
@@ -1157,7 +1157,7 @@ Partial Class Form20
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 100
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "إخفاء القائمة"
         '
         'Label19
         '
@@ -1165,7 +1165,7 @@ Partial Class Form20
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 101
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "إخفاء القائمة"
         '
         'Label13
         '
@@ -1173,7 +1173,7 @@ Partial Class Form20
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 102
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "إغلاق"
         '
         'Label14
         '
@@ -1181,7 +1181,7 @@ Partial Class Form20
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 103
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'ToolTip1
         '

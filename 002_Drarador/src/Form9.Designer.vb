@@ -250,7 +250,7 @@ Partial Class Form9
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 0
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "مسح"
         '
         'Button16
         '
@@ -258,7 +258,7 @@ Partial Class Form9
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 1
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "الحسابات"
         '
         'Button17
         '
@@ -266,7 +266,7 @@ Partial Class Form9
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 2
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = ""
         '
         'Button18
         '
@@ -274,7 +274,7 @@ Partial Class Form9
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 3
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "تنفيذ"
         '
         'ProgressBar1
         '
@@ -289,7 +289,7 @@ Partial Class Form9
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 5
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -298,7 +298,7 @@ Partial Class Form9
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 6
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -306,7 +306,7 @@ Partial Class Form9
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 7
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -314,7 +314,7 @@ Partial Class Form9
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 8
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -322,7 +322,7 @@ Partial Class Form9
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 9
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'DomainUpDown1
         '
@@ -338,7 +338,7 @@ Partial Class Form9
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 11
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = "إخفاء القائمة"
         '
         'Label78
         '
@@ -354,7 +354,7 @@ Partial Class Form9
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 13
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "إخفاء القائمة"
         '
         'GroupBox11
         '
@@ -362,7 +362,7 @@ Partial Class Form9
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 14
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -371,7 +371,7 @@ Partial Class Form9
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 15
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -379,7 +379,7 @@ Partial Class Form9
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 16
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -387,7 +387,7 @@ Partial Class Form9
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 17
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'Label82
         '
@@ -395,7 +395,7 @@ Partial Class Form9
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 18
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -403,7 +403,7 @@ Partial Class Form9
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 19
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -412,7 +412,7 @@ Partial Class Form9
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 20
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -420,7 +420,7 @@ Partial Class Form9
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 21
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label87
         '
@@ -428,7 +428,7 @@ Partial Class Form9
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 22
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'Label86
         '
@@ -436,7 +436,7 @@ Partial Class Form9
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 23
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button21
         '
@@ -444,7 +444,7 @@ Partial Class Form9
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 24
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "إضافة"
         '
         'Button22
         '
@@ -452,7 +452,7 @@ Partial Class Form9
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 25
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إغلاق"
         '
         'Label83
         '
@@ -460,7 +460,7 @@ Partial Class Form9
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 26
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "إخفاء القائمة"
         '
         'GroupBox6
         '
@@ -468,7 +468,7 @@ Partial Class Form9
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 27
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label30
@@ -477,7 +477,7 @@ Partial Class Form9
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 28
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "متابعة"
         '
         'Label51
         '
@@ -485,7 +485,7 @@ Partial Class Form9
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 29
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "تجاهل وإضافة"
         '
         'Label52
         '
@@ -493,7 +493,7 @@ Partial Class Form9
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 30
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -501,7 +501,7 @@ Partial Class Form9
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 31
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'GroupBox7
         '
@@ -509,7 +509,7 @@ Partial Class Form9
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 32
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -518,7 +518,7 @@ Partial Class Form9
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 33
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -526,7 +526,7 @@ Partial Class Form9
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 34
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "تجاهل وتعديل"
         '
         'Label56
         '
@@ -534,7 +534,7 @@ Partial Class Form9
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 35
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -542,7 +542,7 @@ Partial Class Form9
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 36
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -550,7 +550,7 @@ Partial Class Form9
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 37
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إلغاء"
         '
         'ListBox4
         '
@@ -579,7 +579,7 @@ Partial Class Form9
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 41
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Label59
@@ -588,7 +588,7 @@ Partial Class Form9
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 42
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = "إغلاق"
         '
         'Label60
         '
@@ -596,7 +596,7 @@ Partial Class Form9
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 43
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "إلغاء"
         '
         'Label62
         '
@@ -604,7 +604,7 @@ Partial Class Form9
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 44
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label61
         '
@@ -612,7 +612,7 @@ Partial Class Form9
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 45
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'ListBox7
         '
@@ -635,7 +635,7 @@ Partial Class Form9
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox10.TabIndex = 48
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label63
@@ -644,7 +644,7 @@ Partial Class Form9
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 0
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "تجاهل وإضافة"
         '
         'Label72
         '
@@ -652,7 +652,7 @@ Partial Class Form9
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 49
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = "إغلاق"
         '
         'Label68
         '
@@ -692,7 +692,7 @@ Partial Class Form9
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 54
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -700,7 +700,7 @@ Partial Class Form9
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 55
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Label65
         '
@@ -708,7 +708,7 @@ Partial Class Form9
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 56
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label73
         '
@@ -724,7 +724,7 @@ Partial Class Form9
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 58
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'ListBox9
         '
@@ -739,7 +739,7 @@ Partial Class Form9
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 60
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "تجاهل وإضافة"
         '
         'Button2
         '
@@ -747,7 +747,7 @@ Partial Class Form9
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 61
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button3
         '
@@ -755,7 +755,7 @@ Partial Class Form9
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 62
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "إلغاء"
         '
         'Button4
         '
@@ -763,7 +763,7 @@ Partial Class Form9
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 63
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إغلاق"
         '
         'Button5
         '
@@ -771,7 +771,7 @@ Partial Class Form9
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 64
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تجاهل وتعديل"
         '
         'Button6
         '
@@ -779,7 +779,7 @@ Partial Class Form9
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 65
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -787,7 +787,7 @@ Partial Class Form9
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 66
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'Button8
         '
@@ -795,7 +795,7 @@ Partial Class Form9
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 67
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "تجاهل وإضافة"
         '
         'Button9
         '
@@ -803,7 +803,7 @@ Partial Class Form9
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 68
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "متابعة"
         '
         'Button10
         '
@@ -811,7 +811,7 @@ Partial Class Form9
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 69
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'Button11
         '
@@ -819,7 +819,7 @@ Partial Class Form9
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 70
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -827,7 +827,7 @@ Partial Class Form9
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 71
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -835,7 +835,7 @@ Partial Class Form9
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 72
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -843,7 +843,7 @@ Partial Class Form9
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 73
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'DateTimePicker1
         '
@@ -860,7 +860,7 @@ Partial Class Form9
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 75
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'Label88
         '
@@ -868,7 +868,7 @@ Partial Class Form9
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 76
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = ""
         '
         'TextBox8
         '
@@ -884,7 +884,7 @@ Partial Class Form9
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 78
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -893,7 +893,7 @@ Partial Class Form9
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -901,7 +901,7 @@ Partial Class Form9
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 79
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -909,7 +909,7 @@ Partial Class Form9
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 80
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -917,7 +917,7 @@ Partial Class Form9
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 81
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -925,7 +925,7 @@ Partial Class Form9
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 82
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -933,7 +933,7 @@ Partial Class Form9
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 83
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label89
         '
@@ -949,7 +949,7 @@ Partial Class Form9
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 85
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = ""
         '
         'ComboBox19
         '
@@ -964,7 +964,7 @@ Partial Class Form9
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 87
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = ""
         '
         'Label19
         '
@@ -972,7 +972,7 @@ Partial Class Form9
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 88
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label64
         '
@@ -980,7 +980,7 @@ Partial Class Form9
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 89
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label93
         '
@@ -988,7 +988,7 @@ Partial Class Form9
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 90
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'ComboBox3
         '
@@ -1003,7 +1003,7 @@ Partial Class Form9
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 92
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = ""
         '
         'Label17
         '
@@ -1048,7 +1048,7 @@ Partial Class Form9
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 98
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "الأول"
         '
         'Label14
         '
@@ -1056,7 +1056,7 @@ Partial Class Form9
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 99
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "التالي"
         '
         'Label13
         '
@@ -1064,7 +1064,7 @@ Partial Class Form9
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 100
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "السابق"
         '
         'Label12
         '
@@ -1104,7 +1104,7 @@ Partial Class Form9
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 105
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -1120,7 +1120,7 @@ Partial Class Form9
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 107
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'Label5
         '
@@ -1128,7 +1128,7 @@ Partial Class Form9
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 108
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'Label4
         '
@@ -1136,7 +1136,7 @@ Partial Class Form9
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 109
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -1144,7 +1144,7 @@ Partial Class Form9
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 110
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'DataGrid1
         '
@@ -1159,7 +1159,7 @@ Partial Class Form9
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 112
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "حفظ"
         '
         'Label21
         '
@@ -1167,7 +1167,7 @@ Partial Class Form9
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 113
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label23
         '
@@ -1175,7 +1175,7 @@ Partial Class Form9
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 114
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إخفاء القائمة"
         '
         'Label24
         '
@@ -1183,7 +1183,7 @@ Partial Class Form9
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 115
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "حذف"
         '
         'Label25
         '
@@ -1191,7 +1191,7 @@ Partial Class Form9
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 116
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label26
         '
@@ -1199,7 +1199,7 @@ Partial Class Form9
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 117
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label27
         '
@@ -1207,7 +1207,7 @@ Partial Class Form9
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 118
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ وإغلاق"
         '
         'ListBox2
         '
@@ -1224,7 +1224,7 @@ Partial Class Form9
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 120
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label37
@@ -1241,7 +1241,7 @@ Partial Class Form9
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 121
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "إغلاق"
         '
         'Label36
         '
@@ -1249,7 +1249,7 @@ Partial Class Form9
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 122
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "تنفيذ"
         '
         'GroupBox2
         '
@@ -1258,7 +1258,7 @@ Partial Class Form9
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox2.TabIndex = 123
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -1288,7 +1288,7 @@ Partial Class Form9
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 126
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "مسح"
         '
         'Label39
         '
@@ -1296,7 +1296,7 @@ Partial Class Form9
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 127
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "الحسابات"
         '
         'Label40
         '
@@ -1304,7 +1304,7 @@ Partial Class Form9
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 128
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إخفاء القائمة"
         '
         'TextBox5
         '
@@ -1319,7 +1319,7 @@ Partial Class Form9
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 130
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إخفاء القائمة"
         '
         'Label42
         '
@@ -1327,7 +1327,7 @@ Partial Class Form9
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 131
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "إخفاء القائمة"
         '
         'TextBox6
         '
@@ -1342,7 +1342,7 @@ Partial Class Form9
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 133
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إخفاء القائمة"
         '
         'Label44
         '
@@ -1350,7 +1350,7 @@ Partial Class Form9
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'GroupBox3
         '
@@ -1361,7 +1361,7 @@ Partial Class Form9
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 135
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1377,7 +1377,7 @@ Partial Class Form9
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 1
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "إضافة"
         '
         'ListBox1
         '
@@ -1392,7 +1392,7 @@ Partial Class Form9
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 136
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "إغلاق"
         '
         'Label47
         '
@@ -1400,7 +1400,7 @@ Partial Class Form9
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 137
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "اختيار"
         '
         'MainMenu1
         '
@@ -1409,47 +1409,47 @@ Partial Class Form9
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = "طباعة"
         '
         'MenuItem9
         '
         Me.MenuItem9.Index = 1
-        Me.MenuItem9.Text = "MenuItem9"
+        Me.MenuItem9.Text = "تجاهل وتعديل"
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 2
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 3
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = ""
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 4
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = ""
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 5
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = ""
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 6
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = ""
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 7
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = ""
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 8
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = ""
         '
         'Label48
         '
@@ -1457,7 +1457,7 @@ Partial Class Form9
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 138
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "طباعة"
         '
         'Label16
         '
@@ -1465,7 +1465,7 @@ Partial Class Form9
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 139
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأخير"
         '
         'Label1
         '
@@ -1473,7 +1473,7 @@ Partial Class Form9
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 140
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'DateTimePicker2
         '
@@ -1488,7 +1488,7 @@ Partial Class Form9
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 142
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "إخفاء القائمة"
         '
         'Label22
         '
@@ -1496,7 +1496,7 @@ Partial Class Form9
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 143
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label28
         '
@@ -1504,7 +1504,7 @@ Partial Class Form9
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 144
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "إخفاء القائمة"
         '
         'Label29
         '
@@ -1512,7 +1512,7 @@ Partial Class Form9
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 145
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'GroupBox4
         '
@@ -1520,7 +1520,7 @@ Partial Class Form9
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 146
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label31
         '
@@ -1528,7 +1528,7 @@ Partial Class Form9
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 147
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إغلاق"
         '
         'Label32
         '
@@ -1536,7 +1536,7 @@ Partial Class Form9
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 148
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -1544,7 +1544,7 @@ Partial Class Form9
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 149
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'GroupBox5
         '
@@ -1553,7 +1553,7 @@ Partial Class Form9
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 150
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label50
@@ -1570,7 +1570,7 @@ Partial Class Form9
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 151
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إغلاق"
         '
         'Label49
         '
@@ -1578,7 +1578,7 @@ Partial Class Form9
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 152
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'ToolTip1
         '

@@ -208,7 +208,7 @@ Partial Class Form98
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 6
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "طباعة"
         '
         'Label13
         '
@@ -216,7 +216,7 @@ Partial Class Form98
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 7
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "حفظ التعديلات"
         '
         'Label11
         '
@@ -224,7 +224,7 @@ Partial Class Form98
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 8
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "حفظ التعديلات"
         '
         'GroupBox2
         '
@@ -234,7 +234,7 @@ Partial Class Form98
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox2.TabIndex = 9
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox5
@@ -258,7 +258,7 @@ Partial Class Form98
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 10
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         Me.GroupBox4.Visible = False
         '
         'Label30
@@ -276,7 +276,7 @@ Partial Class Form98
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 11
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label33
@@ -285,7 +285,7 @@ Partial Class Form98
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 0
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'ListBox3
         '
@@ -314,7 +314,7 @@ Partial Class Form98
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 15
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "إضافة"
         '
         'Button10
         '
@@ -322,7 +322,7 @@ Partial Class Form98
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 16
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'GroupBox10
         '
@@ -330,7 +330,7 @@ Partial Class Form98
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 17
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Button19
@@ -339,7 +339,7 @@ Partial Class Form98
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 18
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'TextBox2
         '
@@ -355,7 +355,7 @@ Partial Class Form98
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox6.TabIndex = 20
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label37
@@ -364,7 +364,7 @@ Partial Class Form98
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 0
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'GroupBox8
         '
@@ -373,7 +373,7 @@ Partial Class Form98
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 21
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Button2
@@ -382,7 +382,7 @@ Partial Class Form98
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button5
         '
@@ -390,7 +390,7 @@ Partial Class Form98
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 22
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "حذف"
         '
         'ProgressBar1
         '
@@ -413,7 +413,7 @@ Partial Class Form98
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 25
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'DomainUpDown1
         '
@@ -428,7 +428,7 @@ Partial Class Form98
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 27
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'Label78
         '
@@ -444,7 +444,7 @@ Partial Class Form98
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 29
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'Label52
         '
@@ -452,7 +452,7 @@ Partial Class Form98
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 30
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "إخفاء القائمة"
         '
         'Label53
         '
@@ -460,7 +460,7 @@ Partial Class Form98
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 31
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = "حذف"
         '
         'GroupBox11
         '
@@ -469,7 +469,7 @@ Partial Class Form98
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox11.TabIndex = 32
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label56
@@ -478,7 +478,7 @@ Partial Class Form98
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 0
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label54
         '
@@ -486,7 +486,7 @@ Partial Class Form98
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 33
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -494,7 +494,7 @@ Partial Class Form98
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 34
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "حذف"
         '
         'Label57
         '
@@ -502,7 +502,7 @@ Partial Class Form98
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 35
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Button18
         '
@@ -510,7 +510,7 @@ Partial Class Form98
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 36
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "إغلاق"
         '
         'Button17
         '
@@ -518,7 +518,7 @@ Partial Class Form98
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 37
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "حذف"
         '
         'Label10
         '
@@ -526,7 +526,7 @@ Partial Class Form98
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 38
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "حفظ"
         '
         'TextBox7
         '
@@ -564,7 +564,7 @@ Partial Class Form98
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 43
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'DateTimePicker2
         '
@@ -586,7 +586,7 @@ Partial Class Form98
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 46
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'ComboBox5
         '
@@ -601,7 +601,7 @@ Partial Class Form98
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 48
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'GroupBox13
         '
@@ -610,7 +610,7 @@ Partial Class Form98
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(216, 123)
         Me.GroupBox13.TabIndex = 49
-        Me.GroupBox13.Text = "GroupBox13"
+        Me.GroupBox13.Text = ""
         Me.GroupBox13.Visible = False
         '
         'ListBox9
@@ -627,37 +627,37 @@ Partial Class Form98
         'MenuItem4
         '
         Me.MenuItem4.Index = 0
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 1
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "دليل الحسابات"
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 2
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = "حفظ"
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 3
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem8
         '
         Me.MenuItem8.Index = 4
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = ""
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 5
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = "طباعة"
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 6
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = "حفظ التعديلات"
         '
         'Label14
         '
@@ -665,7 +665,7 @@ Partial Class Form98
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 50
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'Label25
         '
@@ -673,7 +673,7 @@ Partial Class Form98
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 51
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "إغلاق"
         '
         'Label34
         '
@@ -681,7 +681,7 @@ Partial Class Form98
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 52
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إضافة"
         '
         'ListBox6
         '
@@ -710,7 +710,7 @@ Partial Class Form98
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 56
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إغلاق"
         '
         'Label28
         '
@@ -718,7 +718,7 @@ Partial Class Form98
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 57
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "إغلاق"
         '
         'GroupBox3
         '
@@ -726,7 +726,7 @@ Partial Class Form98
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox3.TabIndex = 58
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         '
         'Label35
         '
@@ -734,7 +734,7 @@ Partial Class Form98
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 59
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "إغلاق"
         '
         'Label40
         '
@@ -742,7 +742,7 @@ Partial Class Form98
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 60
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'Label44
         '
@@ -750,7 +750,7 @@ Partial Class Form98
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 61
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "إغلاق"
         '
         'GroupBox7
         '
@@ -758,7 +758,7 @@ Partial Class Form98
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 62
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label20
@@ -767,7 +767,7 @@ Partial Class Form98
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 63
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "دليل الحسابات"
         '
         'Label21
         '
@@ -775,7 +775,7 @@ Partial Class Form98
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 64
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "إغلاق"
         '
         'Label22
         '
@@ -783,7 +783,7 @@ Partial Class Form98
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 65
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "إخفاء القائمة"
         '
         'Label23
         '
@@ -791,7 +791,7 @@ Partial Class Form98
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 66
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "اختيار"
         '
         'Label24
         '
@@ -799,7 +799,7 @@ Partial Class Form98
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 67
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "إضافة"
         '
         'Label26
         '
@@ -807,7 +807,7 @@ Partial Class Form98
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 68
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label29
         '
@@ -815,7 +815,7 @@ Partial Class Form98
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 69
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label32
         '
@@ -823,7 +823,7 @@ Partial Class Form98
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 70
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label36
         '
@@ -831,7 +831,7 @@ Partial Class Form98
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 71
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label38
         '
@@ -839,7 +839,7 @@ Partial Class Form98
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 72
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "حذف"
         '
         'Label39
         '
@@ -847,7 +847,7 @@ Partial Class Form98
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 73
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "إلغاء"
         '
         'Label41
         '
@@ -855,7 +855,7 @@ Partial Class Form98
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 74
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label43
         '
@@ -863,7 +863,7 @@ Partial Class Form98
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 75
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "حفظ"
         '
         'Label45
         '
@@ -871,7 +871,7 @@ Partial Class Form98
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 76
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'GroupBox9
         '
@@ -879,7 +879,7 @@ Partial Class Form98
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 77
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Button1
@@ -888,7 +888,7 @@ Partial Class Form98
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 78
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة حساب جديد"
         '
         'Label47
         '
@@ -896,7 +896,7 @@ Partial Class Form98
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 79
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "إغلاق"
         '
         'Label48
         '
@@ -904,7 +904,7 @@ Partial Class Form98
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 80
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Label49
         '
@@ -912,7 +912,7 @@ Partial Class Form98
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 81
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "إضافة حساب جديد"
         '
         'Label51
         '
@@ -920,7 +920,7 @@ Partial Class Form98
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 82
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Button3
         '
@@ -928,7 +928,7 @@ Partial Class Form98
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 83
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "حفظ"
         '
         'Button4
         '
@@ -936,7 +936,7 @@ Partial Class Form98
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 84
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إغلاق"
         '
         'Button6
         '
@@ -944,7 +944,7 @@ Partial Class Form98
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 85
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -952,7 +952,7 @@ Partial Class Form98
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 86
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'Button9
         '
@@ -960,7 +960,7 @@ Partial Class Form98
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 87
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إغلاق"
         '
         'Button11
         '
@@ -968,7 +968,7 @@ Partial Class Form98
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 88
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -976,7 +976,7 @@ Partial Class Form98
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 89
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -984,7 +984,7 @@ Partial Class Form98
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 90
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -992,7 +992,7 @@ Partial Class Form98
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 91
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'Button15
         '
@@ -1000,7 +1000,7 @@ Partial Class Form98
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 92
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "دليل الحسابات"
         '
         'Button16
         '
@@ -1008,7 +1008,7 @@ Partial Class Form98
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 93
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "إغلاق"
         '
         'Label76
         '
@@ -1016,7 +1016,7 @@ Partial Class Form98
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 94
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'Label15
         '
@@ -1024,7 +1024,7 @@ Partial Class Form98
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 95
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "إخفاء القائمة"
         '
         'Label16
         '
@@ -1032,7 +1032,7 @@ Partial Class Form98
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 96
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "إخفاء القائمة"
         '
         'Label17
         '
@@ -1040,7 +1040,7 @@ Partial Class Form98
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 97
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "إخفاء القائمة"
         '
         'Label18
         '
@@ -1048,7 +1048,7 @@ Partial Class Form98
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 98
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "إخفاء القائمة"
         '
         'Label19
         '
@@ -1056,7 +1056,7 @@ Partial Class Form98
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 99
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "إخفاء القائمة"
         '
         'TextBox4
         '
