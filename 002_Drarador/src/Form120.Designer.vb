@@ -275,7 +275,7 @@ Partial Class Form120
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(200, 60)
         Me.GroupPanel1.TabIndex = 1
-        Me.GroupPanel1.Text = "GroupPanel1"
+        Me.GroupPanel1.Text = ""
         Me.GroupPanel1.Visible = False
         '
         'ListView3
@@ -313,7 +313,7 @@ Partial Class Form120
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = "المرفقات"
         '
         'TabControlPanel1
         '
@@ -327,7 +327,7 @@ Partial Class Form120
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "السند"
         '
         'TabControlPanel3
         '
@@ -341,7 +341,7 @@ Partial Class Form120
         '
         Me.TabItem3.AttachedControl = Me.TabControlPanel3
         Me.TabItem3.Name = "TabItem3"
-        Me.TabItem3.Text = "TabItem3"
+        Me.TabItem3.Text = "خيارات"
         '
         'ButtonX5
         '
@@ -349,7 +349,7 @@ Partial Class Form120
         Me.ButtonX5.Name = "ButtonX5"
         Me.ButtonX5.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX5.TabIndex = 4
-        Me.ButtonX5.Text = "ButtonX5"
+        Me.ButtonX5.Text = "حذف الصورة"
         '
         'ButtonX4
         '
@@ -357,7 +357,7 @@ Partial Class Form120
         Me.ButtonX4.Name = "ButtonX4"
         Me.ButtonX4.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX4.TabIndex = 5
-        Me.ButtonX4.Text = "ButtonX4"
+        Me.ButtonX4.Text = "طباعة"
         '
         'ButtonX3
         '
@@ -365,7 +365,7 @@ Partial Class Form120
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX3.TabIndex = 6
-        Me.ButtonX3.Text = "ButtonX3"
+        Me.ButtonX3.Text = "حفظ الصورة باسم"
         '
         'ButtonX2
         '
@@ -373,7 +373,7 @@ Partial Class Form120
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 7
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = "إرفاق صورة"
         '
         'ButtonX1
         '
@@ -381,7 +381,7 @@ Partial Class Form120
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 8
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "اختيار ملف"
         '
         'TextBox7
         '
@@ -396,7 +396,7 @@ Partial Class Form120
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 10
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label6
         '
@@ -404,7 +404,7 @@ Partial Class Form120
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 11
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -412,7 +412,7 @@ Partial Class Form120
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 12
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Panel1
         '
@@ -434,7 +434,7 @@ Partial Class Form120
         Me.ButtonX8.Name = "ButtonX8"
         Me.ButtonX8.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX8.TabIndex = 15
-        Me.ButtonX8.Text = "ButtonX8"
+        Me.ButtonX8.Text = ""
         '
         'ButtonX7
         '
@@ -442,7 +442,7 @@ Partial Class Form120
         Me.ButtonX7.Name = "ButtonX7"
         Me.ButtonX7.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX7.TabIndex = 16
-        Me.ButtonX7.Text = "ButtonX7"
+        Me.ButtonX7.Text = "تصغير"
         '
         'ButtonX6
         '
@@ -450,7 +450,7 @@ Partial Class Form120
         Me.ButtonX6.Name = "ButtonX6"
         Me.ButtonX6.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX6.TabIndex = 17
-        Me.ButtonX6.Text = "ButtonX6"
+        Me.ButtonX6.Text = "تكبير"
         '
         'ListView2
         '
@@ -464,27 +464,27 @@ Partial Class Form120
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ButtonX9
@@ -493,7 +493,7 @@ Partial Class Form120
         Me.ButtonX9.Name = "ButtonX9"
         Me.ButtonX9.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX9.TabIndex = 19
-        Me.ButtonX9.Text = "ButtonX9"
+        Me.ButtonX9.Text = "تغيير العرض"
         '
         'Label17
         '
@@ -525,7 +525,7 @@ Partial Class Form120
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 23
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'TextBox4
         '
@@ -540,7 +540,7 @@ Partial Class Form120
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 25
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'PictureBox2
         '
@@ -585,7 +585,7 @@ Partial Class Form120
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 31
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'TextBox3
         '
@@ -600,7 +600,7 @@ Partial Class Form120
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 33
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "بحث"
         '
         'Button5
         '
@@ -608,7 +608,7 @@ Partial Class Form120
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 34
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "بحث التالي"
         '
         'Label23
         '
@@ -616,7 +616,7 @@ Partial Class Form120
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 35
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'Label21
         '
@@ -624,7 +624,7 @@ Partial Class Form120
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 36
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'TextBox5
         '
@@ -652,132 +652,132 @@ Partial Class Form120
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "رقم الحساب"
         Me.Column8.Name = "Column8"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "اسم الحساب"
         Me.Column7.Name = "Column7"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "العملة"
         Me.Column5.Name = "Column5"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "رمز الحساب"
         Me.Column13.Name = "Column13"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "البيان"
         Me.Column3.Name = "Column3"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "مدين"
         Me.Column1.Name = "Column1"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "العملة"
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "دائن"
         Me.Column2.Name = "Column2"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = "مركز الكلفة"
         Me.Column14.Name = "Column14"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "المندوب"
         Me.Column9.Name = "Column9"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'GroupBox3
@@ -789,7 +789,7 @@ Partial Class Form120
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(272, 86)
         Me.GroupBox3.TabIndex = 40
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -805,7 +805,7 @@ Partial Class Form120
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 1
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button3
         '
@@ -813,7 +813,7 @@ Partial Class Form120
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 2
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اختيار"
         '
         'TextBox6
         '
@@ -937,47 +937,47 @@ Partial Class Form120
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = ""
         '
         'ToolStripMenuItem30
         '
         Me.ToolStripMenuItem30.Name = "ToolStripMenuItem30"
-        Me.ToolStripMenuItem30.Text = "ToolStripMenuItem30"
+        Me.ToolStripMenuItem30.Text = "تعديل كل السندات"
         '
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = "حذف"
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "دفتر استاذ للحساب"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "حذف السطر"
         '
         'ToolStripSeparator1
         '
@@ -987,7 +987,7 @@ Partial Class Form120
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = "دفتر الاستاذ مركز كلفة"
         '
         'ToolStripSeparator5
         '
@@ -1017,92 +1017,92 @@ Partial Class Form120
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = ""
         '
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Text = "ToolStripMenuItem8"
+        Me.ToolStripMenuItem8.Text = ""
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = ""
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = ""
         '
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = ""
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = ""
         '
         'ToolStripMenuItem26
         '
         Me.ToolStripMenuItem26.Name = "ToolStripMenuItem26"
-        Me.ToolStripMenuItem26.Text = "ToolStripMenuItem26"
+        Me.ToolStripMenuItem26.Text = ""
         '
         'ToolStripMenuItem27
         '
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
-        Me.ToolStripMenuItem27.Text = "ToolStripMenuItem27"
+        Me.ToolStripMenuItem27.Text = ""
         '
         'ToolStripMenuItem33
         '
         Me.ToolStripMenuItem33.Name = "ToolStripMenuItem33"
-        Me.ToolStripMenuItem33.Text = "ToolStripMenuItem33"
+        Me.ToolStripMenuItem33.Text = ""
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = ""
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = ""
         '
         'ToolStripMenuItem13
         '
         Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Text = "ToolStripMenuItem13"
+        Me.ToolStripMenuItem13.Text = ""
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = ""
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = ""
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = ""
         '
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Text = "ToolStripMenuItem18"
+        Me.ToolStripMenuItem18.Text = ""
         '
         'ToolStripMenuItem19
         '
         Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Text = "ToolStripMenuItem19"
+        Me.ToolStripMenuItem19.Text = ""
         '
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = ""
         '
         'GroupBox23
         '
@@ -1111,7 +1111,7 @@ Partial Class Form120
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 56
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button1
@@ -1120,7 +1120,7 @@ Partial Class Form120
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 0
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "اختيار"
         '
         'Button52
         '
@@ -1128,7 +1128,7 @@ Partial Class Form120
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 57
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = ""
         '
         'Button51
         '
@@ -1136,7 +1136,7 @@ Partial Class Form120
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 58
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -1144,7 +1144,7 @@ Partial Class Form120
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 59
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -1152,7 +1152,7 @@ Partial Class Form120
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 60
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -1160,7 +1160,7 @@ Partial Class Form120
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 61
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -1168,7 +1168,7 @@ Partial Class Form120
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 62
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'PictureBox1
         '
@@ -1189,12 +1189,12 @@ Partial Class Form120
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'Label1
@@ -1203,7 +1203,7 @@ Partial Class Form120
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 65
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'ListBox1
         '
@@ -1242,52 +1242,52 @@ Partial Class Form120
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "ToolStripButton10"
+        Me.ToolStripButton10.Text = "حفظ"
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = ""
         '
         'ToolStripComboBox2
         '
@@ -1302,47 +1302,47 @@ Partial Class Form120
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = "ToolStripLabel7"
+        Me.ToolStripLabel7.Text = ""
         '
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'اوامرToolStripMenuItem
         '
         Me.اوامرToolStripMenuItem.Name = "اوامرToolStripMenuItem"
-        Me.اوامرToolStripMenuItem.Text = "اوامرToolStripMenuItem"
+        Me.اوامرToolStripMenuItem.Text = "أوامر"
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ButtonX11
         '
@@ -1350,7 +1350,7 @@ Partial Class Form120
         Me.ButtonX11.Name = "ButtonX11"
         Me.ButtonX11.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX11.TabIndex = 70
-        Me.ButtonX11.Text = "ButtonX11"
+        Me.ButtonX11.Text = "اذن صرف مالي"
         '
         'OpenFileDialog1
         '

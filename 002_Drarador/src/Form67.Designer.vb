@@ -403,7 +403,7 @@ Partial Class Form67
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 1
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label17
         '
@@ -449,7 +449,7 @@ Partial Class Form67
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 7
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label22
         '
@@ -481,7 +481,7 @@ Partial Class Form67
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 11
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = ""
         '
         'Button2
         '
@@ -489,7 +489,7 @@ Partial Class Form67
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 12
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "2"
         '
         'Button3
         '
@@ -497,7 +497,7 @@ Partial Class Form67
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 13
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "3"
         '
         'Button4
         '
@@ -505,7 +505,7 @@ Partial Class Form67
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 14
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "4"
         '
         'Button5
         '
@@ -513,7 +513,7 @@ Partial Class Form67
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 15
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "5"
         '
         'Button6
         '
@@ -521,7 +521,7 @@ Partial Class Form67
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 16
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "6"
         '
         'Button7
         '
@@ -529,7 +529,7 @@ Partial Class Form67
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 17
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "7"
         '
         'Button8
         '
@@ -537,7 +537,7 @@ Partial Class Form67
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 18
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "8"
         '
         'Button9
         '
@@ -545,7 +545,7 @@ Partial Class Form67
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 19
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "9"
         '
         'Button11
         '
@@ -553,7 +553,7 @@ Partial Class Form67
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 20
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "فتح درج النقود"
         '
         'Button12
         '
@@ -561,7 +561,7 @@ Partial Class Form67
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 21
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "0"
         '
         'Label25
         '
@@ -577,7 +577,7 @@ Partial Class Form67
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 23
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "مسح"
         '
         'Button13
         '
@@ -585,7 +585,7 @@ Partial Class Form67
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 24
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "عرض المبلغ على شاشة الزبون"
         '
         'Label28
         '
@@ -593,7 +593,7 @@ Partial Class Form67
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 25
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'GroupBox23
         '
@@ -608,7 +608,7 @@ Partial Class Form67
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(600, 80)
         Me.GroupBox23.TabIndex = 26
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -617,7 +617,7 @@ Partial Class Form67
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = ""
         '
         'Button51
         '
@@ -625,7 +625,7 @@ Partial Class Form67
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 1
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -633,7 +633,7 @@ Partial Class Form67
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 2
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -641,7 +641,7 @@ Partial Class Form67
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 3
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -649,7 +649,7 @@ Partial Class Form67
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 4
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -657,7 +657,7 @@ Partial Class Form67
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 5
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label34
         '
@@ -665,7 +665,7 @@ Partial Class Form67
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 6
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "متابعة"
         '
         'Label29
         '
@@ -673,7 +673,7 @@ Partial Class Form67
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 27
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label32
         '
@@ -681,7 +681,7 @@ Partial Class Form67
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 28
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label38
         '
@@ -689,7 +689,7 @@ Partial Class Form67
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 29
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label39
         '
@@ -697,7 +697,7 @@ Partial Class Form67
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 30
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -705,7 +705,7 @@ Partial Class Form67
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 31
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Label41
         '
@@ -713,7 +713,7 @@ Partial Class Form67
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 32
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label43
         '
@@ -721,7 +721,7 @@ Partial Class Form67
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 33
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Button14
         '
@@ -729,7 +729,7 @@ Partial Class Form67
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 34
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "حذف السطر"
         '
         'Label163
         '
@@ -737,7 +737,7 @@ Partial Class Form67
         Me.Label163.Name = "Label163"
         Me.Label163.Size = New System.Drawing.Size(120, 20)
         Me.Label163.TabIndex = 35
-        Me.Label163.Text = "Label163"
+        Me.Label163.Text = ""
         '
         'DateTimePicker1
         '
@@ -760,7 +760,7 @@ Partial Class Form67
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 38
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "زيادة الكمية"
         '
         'Button16
         '
@@ -768,7 +768,7 @@ Partial Class Form67
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 39
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "إنقاص الكمية"
         '
         'SwitchButton1
         '
@@ -790,12 +790,12 @@ Partial Class Form67
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'Button17
@@ -804,7 +804,7 @@ Partial Class Form67
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 42
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "."
         '
         'Button18
         '
@@ -812,7 +812,7 @@ Partial Class Form67
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 43
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "00"
         '
         'SwitchButton2
         '
@@ -827,7 +827,7 @@ Partial Class Form67
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 45
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "بحث عن مادة"
         '
         'Button20
         '
@@ -835,7 +835,7 @@ Partial Class Form67
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 46
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "الدفع"
         '
         'Label9
         '
@@ -843,7 +843,7 @@ Partial Class Form67
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 47
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label14
         '
@@ -851,7 +851,7 @@ Partial Class Form67
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 48
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'TextBox6
         '
@@ -866,7 +866,7 @@ Partial Class Form67
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 50
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "بطاقة عضوية"
         '
         'TextBox7
         '
@@ -881,7 +881,7 @@ Partial Class Form67
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 52
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'TextBox8
         '
@@ -912,7 +912,7 @@ Partial Class Form67
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 56
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Button22
         '
@@ -920,7 +920,7 @@ Partial Class Form67
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 57
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "+5"
         '
         'Button23
         '
@@ -928,7 +928,7 @@ Partial Class Form67
         Me.Button23.Name = "Button23"
         Me.Button23.Size = New System.Drawing.Size(100, 26)
         Me.Button23.TabIndex = 58
-        Me.Button23.Text = "Button23"
+        Me.Button23.Text = "+10"
         '
         'Button24
         '
@@ -936,7 +936,7 @@ Partial Class Form67
         Me.Button24.Name = "Button24"
         Me.Button24.Size = New System.Drawing.Size(100, 26)
         Me.Button24.TabIndex = 59
-        Me.Button24.Text = "Button24"
+        Me.Button24.Text = "+20"
         '
         'Button25
         '
@@ -944,7 +944,7 @@ Partial Class Form67
         Me.Button25.Name = "Button25"
         Me.Button25.Size = New System.Drawing.Size(100, 26)
         Me.Button25.TabIndex = 60
-        Me.Button25.Text = "Button25"
+        Me.Button25.Text = "+50"
         '
         'Button26
         '
@@ -952,7 +952,7 @@ Partial Class Form67
         Me.Button26.Name = "Button26"
         Me.Button26.Size = New System.Drawing.Size(100, 26)
         Me.Button26.TabIndex = 61
-        Me.Button26.Text = "Button26"
+        Me.Button26.Text = "+100"
         '
         'Button27
         '
@@ -960,7 +960,7 @@ Partial Class Form67
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(100, 26)
         Me.Button27.TabIndex = 62
-        Me.Button27.Text = "Button27"
+        Me.Button27.Text = "+200"
         '
         'Button28
         '
@@ -968,7 +968,7 @@ Partial Class Form67
         Me.Button28.Name = "Button28"
         Me.Button28.Size = New System.Drawing.Size(100, 26)
         Me.Button28.TabIndex = 63
-        Me.Button28.Text = "Button28"
+        Me.Button28.Text = "+500"
         '
         'Button29
         '
@@ -976,7 +976,7 @@ Partial Class Form67
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New System.Drawing.Size(100, 26)
         Me.Button29.TabIndex = 64
-        Me.Button29.Text = "Button29"
+        Me.Button29.Text = "+1000"
         '
         'Button30
         '
@@ -984,7 +984,7 @@ Partial Class Form67
         Me.Button30.Name = "Button30"
         Me.Button30.Size = New System.Drawing.Size(100, 26)
         Me.Button30.TabIndex = 65
-        Me.Button30.Text = "Button30"
+        Me.Button30.Text = "+1"
         '
         'Label50
         '
@@ -992,7 +992,7 @@ Partial Class Form67
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 66
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'TextBox10
         '
@@ -1021,7 +1021,7 @@ Partial Class Form67
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 70
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "فاتورة جديدة"
         '
         'Label37
         '
@@ -1029,7 +1029,7 @@ Partial Class Form67
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 71
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "طباعة"
         '
         'Label36
         '
@@ -1037,7 +1037,7 @@ Partial Class Form67
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 72
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "حذف"
         '
         'PanelEx3
         '
@@ -1134,262 +1134,262 @@ Partial Class Form67
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.HeaderText = ""
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رقم المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "اسم المادة"
         Me.Column15.Name = "Column15"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "المستودع"
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = "الرقم التسلسلي"
         Me.Column21.Name = "Column21"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الوحدة"
         Me.Column4.Name = "Column4"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "سعر المستهلك"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الخصم"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "السعر بعد التخفيض"
         Me.Column9.Name = "Column9"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = ""
         Me.Column18.Name = "Column18"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "الإجمالي بعد التخفيض"
         Me.Column12.Name = "Column12"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "التكلفة"
         Me.Column17.Name = "Column17"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = "رمز المادة"
         Me.Column14.Name = "Column14"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = "سعر الوحدة شامل التخفيض"
         Me.Column20.Name = "Column20"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = "أدنى سعر بيع"
         Me.Column24.Name = "Column24"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = "سعر المستهلك"
         Me.Column25.Name = "Column25"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = "سعر الشراء"
         Me.Column26.Name = "Column26"
         '
         'Column27
         '
-        Me.Column27.HeaderText = "Column27"
+        Me.Column27.HeaderText = "إجمالي التكلفة"
         Me.Column27.Name = "Column27"
         '
         'RadioButton3
@@ -1398,7 +1398,7 @@ Partial Class Form67
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 1
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = ""
         '
         'RadioButton4
         '
@@ -1406,7 +1406,7 @@ Partial Class Form67
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 2
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = ""
         '
         'RadioButton1
         '
@@ -1414,7 +1414,7 @@ Partial Class Form67
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 3
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'Label33
         '
@@ -1422,7 +1422,7 @@ Partial Class Form67
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 4
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label46
         '
@@ -1430,7 +1430,7 @@ Partial Class Form67
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 5
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'PictureBox2
         '
@@ -1443,7 +1443,7 @@ Partial Class Form67
         '
         Me.TabItem3.AttachedControl = Me.TabControlPanel3
         Me.TabItem3.Name = "TabItem3"
-        Me.TabItem3.Text = "TabItem3"
+        Me.TabItem3.Text = "الدفع"
         '
         'TabControlPanel4
         '
@@ -1496,7 +1496,7 @@ Partial Class Form67
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 2
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = "رقم التفويض"
         '
         'Label92
         '
@@ -1520,7 +1520,7 @@ Partial Class Form67
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 5
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label76
         '
@@ -1528,7 +1528,7 @@ Partial Class Form67
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 6
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'Label75
         '
@@ -1536,7 +1536,7 @@ Partial Class Form67
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 7
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = ""
         '
         'TextBox29
         '
@@ -1565,7 +1565,7 @@ Partial Class Form67
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 11
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = ""
         '
         'TextBox27
         '
@@ -1594,7 +1594,7 @@ Partial Class Form67
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 15
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = ""
         '
         'TextBox25
         '
@@ -1616,7 +1616,7 @@ Partial Class Form67
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 18
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         '
         'Label70
         '
@@ -1624,7 +1624,7 @@ Partial Class Form67
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 19
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'Label69
         '
@@ -1632,7 +1632,7 @@ Partial Class Form67
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 20
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'Label68
         '
@@ -1640,7 +1640,7 @@ Partial Class Form67
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 21
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = ""
         '
         'TextBox22
         '
@@ -1653,7 +1653,7 @@ Partial Class Form67
         '
         Me.TabItem4.AttachedControl = Me.TabControlPanel4
         Me.TabItem4.Name = "TabItem4"
-        Me.TabItem4.Text = "TabItem4"
+        Me.TabItem4.Text = "البطاقات"
         '
         'TabControlPanel1
         '
@@ -1702,17 +1702,17 @@ Partial Class Form67
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'PictureBox9
@@ -1726,7 +1726,7 @@ Partial Class Form67
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = "الفاتورة"
         '
         'ToolStrip1
         '
@@ -1739,22 +1739,22 @@ Partial Class Form67
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = "طباعة"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = ""
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = "فاتورة جديدة"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripComboBox1
         '
@@ -1769,17 +1769,17 @@ Partial Class Form67
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripComboBox3
         '
@@ -1789,27 +1789,27 @@ Partial Class Form67
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = ""
         '
         'ToolStripMenuItem88
         '
         Me.ToolStripMenuItem88.Name = "ToolStripMenuItem88"
-        Me.ToolStripMenuItem88.Text = "ToolStripMenuItem88"
+        Me.ToolStripMenuItem88.Text = "خيارات"
         '
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'ToolStripSeparator3
         '
@@ -1834,7 +1834,7 @@ Partial Class Form67
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = "ToolStripLabel7"
+        Me.ToolStripLabel7.Text = ""
         '
         'ToolStripComboBox4
         '
@@ -1854,7 +1854,7 @@ Partial Class Form67
         'ToolStripLabel10
         '
         Me.ToolStripLabel10.Name = "ToolStripLabel10"
-        Me.ToolStripLabel10.Text = "ToolStripLabel10"
+        Me.ToolStripLabel10.Text = ""
         '
         'ToolStripComboBox6
         '
@@ -1882,7 +1882,7 @@ Partial Class Form67
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 79
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Button31
         '
@@ -1890,7 +1890,7 @@ Partial Class Form67
         Me.Button31.Name = "Button31"
         Me.Button31.Size = New System.Drawing.Size(100, 26)
         Me.Button31.TabIndex = 80
-        Me.Button31.Text = "Button31"
+        Me.Button31.Text = "تقريب"
         '
         'Label5
         '
@@ -1898,7 +1898,7 @@ Partial Class Form67
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 81
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label54
         '
@@ -1914,7 +1914,7 @@ Partial Class Form67
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 83
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label56
         '
@@ -1930,7 +1930,7 @@ Partial Class Form67
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 85
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label51
         '
@@ -1938,7 +1938,7 @@ Partial Class Form67
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 86
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'GroupPanel2
         '
@@ -1949,7 +1949,7 @@ Partial Class Form67
         Me.GroupPanel2.Name = "GroupPanel2"
         Me.GroupPanel2.Size = New System.Drawing.Size(268, 148)
         Me.GroupPanel2.TabIndex = 87
-        Me.GroupPanel2.Text = "GroupPanel2"
+        Me.GroupPanel2.Text = ""
         Me.GroupPanel2.Visible = False
         '
         'TextBox13
@@ -1965,7 +1965,7 @@ Partial Class Form67
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 1
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = "إغلاق"
         '
         'PictureBox10
         '
@@ -1987,7 +1987,7 @@ Partial Class Form67
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 89
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label19
         '
@@ -1995,7 +1995,7 @@ Partial Class Form67
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 90
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label52
         '
@@ -2003,7 +2003,7 @@ Partial Class Form67
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 91
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -2011,7 +2011,7 @@ Partial Class Form67
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 92
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'Label55
         '
@@ -2019,7 +2019,7 @@ Partial Class Form67
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 93
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'Label67
         '
@@ -2027,7 +2027,7 @@ Partial Class Form67
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 94
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'TextBox32
         '
@@ -2042,7 +2042,7 @@ Partial Class Form67
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 96
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'Label65
         '
@@ -2050,7 +2050,7 @@ Partial Class Form67
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 97
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'TextBox31
         '
@@ -2079,7 +2079,7 @@ Partial Class Form67
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(550, 89)
         Me.GroupPanel1.TabIndex = 100
-        Me.GroupPanel1.Text = "GroupPanel1"
+        Me.GroupPanel1.Text = ""
         Me.GroupPanel1.Visible = False
         '
         'Label79
@@ -2088,7 +2088,7 @@ Partial Class Form67
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 0
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'ButtonX2
         '
@@ -2096,7 +2096,7 @@ Partial Class Form67
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 1
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = "عرض"
         '
         'TextBox16
         '
@@ -2118,7 +2118,7 @@ Partial Class Form67
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 4
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "حسب الأرقام"
         '
         'RadioButton2
         '
@@ -2126,7 +2126,7 @@ Partial Class Form67
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 5
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "حسب الفرع"
         '
         'ComboBox1
         '
@@ -2141,7 +2141,7 @@ Partial Class Form67
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 101
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label60
         '
@@ -2171,7 +2171,7 @@ Partial Class Form67
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 105
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'Label10
         '
@@ -2179,7 +2179,7 @@ Partial Class Form67
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 106
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label11
         '
@@ -2195,7 +2195,7 @@ Partial Class Form67
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 108
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Label209
         '
@@ -2218,7 +2218,7 @@ Partial Class Form67
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 111
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Label6
         '
@@ -2226,7 +2226,7 @@ Partial Class Form67
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 112
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label4
         '
@@ -2234,7 +2234,7 @@ Partial Class Form67
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 113
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label3
         '
@@ -2265,7 +2265,7 @@ Partial Class Form67
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 117
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label58
         '
@@ -2273,7 +2273,7 @@ Partial Class Form67
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 118
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "السابقة"
         '
         'Label61
         '
@@ -2281,7 +2281,7 @@ Partial Class Form67
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 119
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = "الأخيرة"
         '
         'TextBox4
         '
@@ -2296,7 +2296,7 @@ Partial Class Form67
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 121
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'TextBox5
         '
@@ -2311,7 +2311,7 @@ Partial Class Form67
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 123
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'MenuStrip1
         '
@@ -2324,22 +2324,22 @@ Partial Class Form67
         'أوامرToolStripMenuItem
         '
         Me.أوامرToolStripMenuItem.Name = "أوامرToolStripMenuItem"
-        Me.أوامرToolStripMenuItem.Text = "أوامرToolStripMenuItem"
+        Me.أوامرToolStripMenuItem.Text = "أوامر"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "الدفع"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "متابعة"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = ""
         '
         'PrintDocument1
         '
