@@ -295,7 +295,7 @@ Partial Class Form101
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 0
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label30
@@ -304,7 +304,7 @@ Partial Class Form101
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 1
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "متابعة"
         '
         'Label51
         '
@@ -312,7 +312,7 @@ Partial Class Form101
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 2
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "تجاهل وإضافة"
         '
         'Label52
         '
@@ -320,7 +320,7 @@ Partial Class Form101
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 3
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -328,7 +328,7 @@ Partial Class Form101
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 4
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'GroupBox7
         '
@@ -336,7 +336,7 @@ Partial Class Form101
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 5
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -345,7 +345,7 @@ Partial Class Form101
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 6
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -353,7 +353,7 @@ Partial Class Form101
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 7
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "تجاهل وتعديل"
         '
         'Label56
         '
@@ -361,7 +361,7 @@ Partial Class Form101
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 8
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -369,7 +369,7 @@ Partial Class Form101
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 9
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -377,7 +377,7 @@ Partial Class Form101
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 10
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إلغاء"
         '
         'ListBox4
         '
@@ -406,7 +406,7 @@ Partial Class Form101
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 14
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Label59
@@ -415,7 +415,7 @@ Partial Class Form101
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 15
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = "إغلاق"
         '
         'Label60
         '
@@ -423,7 +423,7 @@ Partial Class Form101
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 16
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "إلغاء"
         '
         'Label62
         '
@@ -431,7 +431,7 @@ Partial Class Form101
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 17
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label61
         '
@@ -439,7 +439,7 @@ Partial Class Form101
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 18
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'ListBox7
         '
@@ -461,7 +461,7 @@ Partial Class Form101
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 21
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label72
@@ -470,7 +470,7 @@ Partial Class Form101
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 22
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = "إغلاق"
         '
         'Label68
         '
@@ -510,7 +510,7 @@ Partial Class Form101
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 27
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -518,7 +518,7 @@ Partial Class Form101
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 28
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Label65
         '
@@ -526,7 +526,7 @@ Partial Class Form101
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 29
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label64
         '
@@ -534,7 +534,7 @@ Partial Class Form101
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 30
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label63
         '
@@ -542,7 +542,7 @@ Partial Class Form101
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 31
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "تجاهل وإضافة"
         '
         'Label73
         '
@@ -558,7 +558,7 @@ Partial Class Form101
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 33
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'ListBox9
         '
@@ -573,7 +573,7 @@ Partial Class Form101
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 35
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "تجاهل وإضافة"
         '
         'Button2
         '
@@ -581,7 +581,7 @@ Partial Class Form101
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 36
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button3
         '
@@ -589,7 +589,7 @@ Partial Class Form101
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 37
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "إلغاء"
         '
         'Button4
         '
@@ -597,7 +597,7 @@ Partial Class Form101
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 38
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إغلاق"
         '
         'Button5
         '
@@ -605,7 +605,7 @@ Partial Class Form101
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 39
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "تجاهل وتعديل"
         '
         'Button6
         '
@@ -613,7 +613,7 @@ Partial Class Form101
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 40
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -621,7 +621,7 @@ Partial Class Form101
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 41
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'Button8
         '
@@ -629,7 +629,7 @@ Partial Class Form101
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 42
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "تجاهل وإضافة"
         '
         'Button9
         '
@@ -637,7 +637,7 @@ Partial Class Form101
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 43
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "متابعة"
         '
         'Button10
         '
@@ -645,7 +645,7 @@ Partial Class Form101
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 44
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'Button11
         '
@@ -653,7 +653,7 @@ Partial Class Form101
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 45
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -661,7 +661,7 @@ Partial Class Form101
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 46
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -669,7 +669,7 @@ Partial Class Form101
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 47
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -677,7 +677,7 @@ Partial Class Form101
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 48
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'Button15
         '
@@ -685,7 +685,7 @@ Partial Class Form101
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 49
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "مسح"
         '
         'Button16
         '
@@ -693,7 +693,7 @@ Partial Class Form101
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 50
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "الحسابات"
         '
         'Button17
         '
@@ -701,7 +701,7 @@ Partial Class Form101
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 51
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "إغلاق"
         '
         'Button18
         '
@@ -709,7 +709,7 @@ Partial Class Form101
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 52
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "تنفيذ"
         '
         'ProgressBar1
         '
@@ -724,7 +724,7 @@ Partial Class Form101
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 54
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -733,7 +733,7 @@ Partial Class Form101
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 55
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -741,7 +741,7 @@ Partial Class Form101
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 56
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -749,7 +749,7 @@ Partial Class Form101
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 57
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -757,7 +757,7 @@ Partial Class Form101
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 58
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'DomainUpDown1
         '
@@ -773,7 +773,7 @@ Partial Class Form101
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 60
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = "إخفاء القائمة"
         '
         'Label78
         '
@@ -789,7 +789,7 @@ Partial Class Form101
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 62
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "إخفاء القائمة"
         '
         'GroupBox11
         '
@@ -797,7 +797,7 @@ Partial Class Form101
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 63
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -806,7 +806,7 @@ Partial Class Form101
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 64
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -814,7 +814,7 @@ Partial Class Form101
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 65
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -822,7 +822,7 @@ Partial Class Form101
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 66
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'Label82
         '
@@ -830,7 +830,7 @@ Partial Class Form101
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 67
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -838,7 +838,7 @@ Partial Class Form101
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 68
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -847,7 +847,7 @@ Partial Class Form101
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 69
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -855,7 +855,7 @@ Partial Class Form101
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 70
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label87
         '
@@ -863,7 +863,7 @@ Partial Class Form101
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 71
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'Label86
         '
@@ -871,7 +871,7 @@ Partial Class Form101
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 72
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button21
         '
@@ -879,7 +879,7 @@ Partial Class Form101
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 73
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "إضافة"
         '
         'Button22
         '
@@ -887,7 +887,7 @@ Partial Class Form101
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 74
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إغلاق"
         '
         'Label83
         '
@@ -895,7 +895,7 @@ Partial Class Form101
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 75
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "إخفاء القائمة"
         '
         'DateTimePicker1
         '
@@ -912,7 +912,7 @@ Partial Class Form101
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 77
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'Label88
         '
@@ -920,7 +920,7 @@ Partial Class Form101
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 78
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = ""
         '
         'TextBox8
         '
@@ -936,7 +936,7 @@ Partial Class Form101
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 80
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -945,7 +945,7 @@ Partial Class Form101
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -953,7 +953,7 @@ Partial Class Form101
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 81
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -961,7 +961,7 @@ Partial Class Form101
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 82
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -969,7 +969,7 @@ Partial Class Form101
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 83
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -977,7 +977,7 @@ Partial Class Form101
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 84
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -985,7 +985,7 @@ Partial Class Form101
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 85
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Label89
         '
@@ -1001,7 +1001,7 @@ Partial Class Form101
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 87
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = ""
         '
         'Label92
         '
@@ -1009,7 +1009,7 @@ Partial Class Form101
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 88
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = ""
         '
         'Label93
         '
@@ -1017,7 +1017,7 @@ Partial Class Form101
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 89
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'ComboBox5
         '
@@ -1062,7 +1062,7 @@ Partial Class Form101
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 95
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "إخفاء القائمة"
         '
         'TextBox3
         '
@@ -1091,7 +1091,7 @@ Partial Class Form101
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 99
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "الأول"
         '
         'Label14
         '
@@ -1099,7 +1099,7 @@ Partial Class Form101
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 100
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "التالي"
         '
         'Label13
         '
@@ -1107,7 +1107,7 @@ Partial Class Form101
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 101
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "السابق"
         '
         'Label12
         '
@@ -1147,7 +1147,7 @@ Partial Class Form101
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 106
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -1163,7 +1163,7 @@ Partial Class Form101
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 108
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'Label5
         '
@@ -1171,7 +1171,7 @@ Partial Class Form101
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 109
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'Label4
         '
@@ -1179,7 +1179,7 @@ Partial Class Form101
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 110
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -1187,7 +1187,7 @@ Partial Class Form101
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 111
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'DataGrid1
         '
@@ -1202,7 +1202,7 @@ Partial Class Form101
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 113
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "حفظ"
         '
         'Label21
         '
@@ -1210,7 +1210,7 @@ Partial Class Form101
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 114
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label23
         '
@@ -1218,7 +1218,7 @@ Partial Class Form101
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 115
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إخفاء القائمة"
         '
         'Label24
         '
@@ -1226,7 +1226,7 @@ Partial Class Form101
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 116
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "حذف"
         '
         'Label25
         '
@@ -1234,7 +1234,7 @@ Partial Class Form101
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 117
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label26
         '
@@ -1242,7 +1242,7 @@ Partial Class Form101
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 118
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label27
         '
@@ -1250,7 +1250,7 @@ Partial Class Form101
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 119
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ"
         '
         'ListBox2
         '
@@ -1267,7 +1267,7 @@ Partial Class Form101
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 121
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label37
@@ -1284,7 +1284,7 @@ Partial Class Form101
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 122
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "إغلاق"
         '
         'Label36
         '
@@ -1292,7 +1292,7 @@ Partial Class Form101
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 123
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "تنفيذ"
         '
         'GroupBox2
         '
@@ -1302,7 +1302,7 @@ Partial Class Form101
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
         Me.GroupBox2.TabIndex = 124
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -1340,7 +1340,7 @@ Partial Class Form101
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 127
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = "مسح"
         '
         'Label39
         '
@@ -1348,7 +1348,7 @@ Partial Class Form101
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 128
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "الحسابات"
         '
         'Label40
         '
@@ -1356,7 +1356,7 @@ Partial Class Form101
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 129
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إخفاء القائمة"
         '
         'TextBox5
         '
@@ -1371,7 +1371,7 @@ Partial Class Form101
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 131
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إخفاء القائمة"
         '
         'Label42
         '
@@ -1379,7 +1379,7 @@ Partial Class Form101
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 132
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "إخفاء القائمة"
         '
         'Label43
         '
@@ -1387,7 +1387,7 @@ Partial Class Form101
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 133
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إخفاء القائمة"
         '
         'Label44
         '
@@ -1395,7 +1395,7 @@ Partial Class Form101
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'GroupBox3
         '
@@ -1406,7 +1406,7 @@ Partial Class Form101
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 135
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1422,7 +1422,7 @@ Partial Class Form101
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 1
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "إضافة"
         '
         'ListBox1
         '
@@ -1437,7 +1437,7 @@ Partial Class Form101
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 136
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "إغلاق"
         '
         'Label47
         '
@@ -1445,7 +1445,7 @@ Partial Class Form101
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 137
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "اختيار"
         '
         'MainMenu1
         '
@@ -1454,42 +1454,42 @@ Partial Class Form101
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = "طباعة"
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 1
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 2
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 3
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 4
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = "جديد"
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 5
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = "حفظ"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 6
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "إلغاء"
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 7
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = "حفظ"
         '
         'Label48
         '
@@ -1497,7 +1497,7 @@ Partial Class Form101
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 138
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "طباعة"
         '
         'Label16
         '
@@ -1505,7 +1505,7 @@ Partial Class Form101
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 139
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأخير"
         '
         'Label1
         '
@@ -1513,7 +1513,7 @@ Partial Class Form101
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 140
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'DateTimePicker2
         '
@@ -1528,7 +1528,7 @@ Partial Class Form101
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 142
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "إخفاء القائمة"
         '
         'Label22
         '
@@ -1536,7 +1536,7 @@ Partial Class Form101
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 143
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "بحث"
         '
         'Label28
         '
@@ -1544,7 +1544,7 @@ Partial Class Form101
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 144
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "إخفاء القائمة"
         '
         'Label29
         '
@@ -1552,7 +1552,7 @@ Partial Class Form101
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 145
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'GroupBox4
         '
@@ -1560,7 +1560,7 @@ Partial Class Form101
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 146
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label31
         '
@@ -1568,7 +1568,7 @@ Partial Class Form101
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 147
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إغلاق"
         '
         'Label32
         '
@@ -1576,7 +1576,7 @@ Partial Class Form101
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 148
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -1584,7 +1584,7 @@ Partial Class Form101
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 149
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'GroupBox5
         '
@@ -1593,7 +1593,7 @@ Partial Class Form101
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 150
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label50
@@ -1610,7 +1610,7 @@ Partial Class Form101
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 151
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إغلاق"
         '
         'Label49
         '
@@ -1618,7 +1618,7 @@ Partial Class Form101
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 152
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'ToolTip1
         '

@@ -315,7 +315,7 @@ Partial Public Class Form138
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 4
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'Label23
         '
@@ -323,7 +323,7 @@ Partial Public Class Form138
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 5
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'Label24
         '
@@ -331,7 +331,7 @@ Partial Public Class Form138
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 6
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label37
         '
@@ -339,7 +339,7 @@ Partial Public Class Form138
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 7
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'TextBox35
         '
@@ -354,7 +354,7 @@ Partial Public Class Form138
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 9
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label35
         '
@@ -362,7 +362,7 @@ Partial Public Class Form138
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 10
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label34
         '
@@ -370,7 +370,7 @@ Partial Public Class Form138
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 11
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'ComboBox3
         '
@@ -399,7 +399,7 @@ Partial Public Class Form138
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 15
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'TextBox37
         '
@@ -414,7 +414,7 @@ Partial Public Class Form138
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 17
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label39
         '
@@ -422,7 +422,7 @@ Partial Public Class Form138
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 18
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -430,7 +430,7 @@ Partial Public Class Form138
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 19
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'ComboBox4
         '
@@ -459,7 +459,7 @@ Partial Public Class Form138
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 23
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'TextBox42
         '
@@ -495,7 +495,7 @@ Partial Public Class Form138
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 28
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'TextBox40
         '
@@ -531,7 +531,7 @@ Partial Public Class Form138
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 33
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'TextBox38
         '
@@ -567,7 +567,7 @@ Partial Public Class Form138
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 38
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'TextBox44
         '
@@ -589,7 +589,7 @@ Partial Public Class Form138
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 41
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'TextBox46
         '
@@ -604,7 +604,7 @@ Partial Public Class Form138
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 43
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'TextBox45
         '
@@ -619,7 +619,7 @@ Partial Public Class Form138
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 45
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label53
         '
@@ -627,7 +627,7 @@ Partial Public Class Form138
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 46
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'TextBox52
         '
@@ -649,7 +649,7 @@ Partial Public Class Form138
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 49
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'TextBox50
         '
@@ -664,7 +664,7 @@ Partial Public Class Form138
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 51
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'TextBox49
         '
@@ -679,7 +679,7 @@ Partial Public Class Form138
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 53
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'TextBox48
         '
@@ -694,7 +694,7 @@ Partial Public Class Form138
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 55
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label55
         '
@@ -710,7 +710,7 @@ Partial Public Class Form138
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 57
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -726,7 +726,7 @@ Partial Public Class Form138
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 59
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'PictureBox2
         '
@@ -743,7 +743,7 @@ Partial Public Class Form138
         Me.Groupbox3.Name = "Groupbox3"
         Me.Groupbox3.Size = New System.Drawing.Size(238, 62)
         Me.Groupbox3.TabIndex = 61
-        Me.Groupbox3.Text = "Groupbox3"
+        Me.Groupbox3.Text = ""
         Me.Groupbox3.Visible = False
         '
         'Label60
@@ -752,7 +752,7 @@ Partial Public Class Form138
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 0
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'Button13
         '
@@ -760,7 +760,7 @@ Partial Public Class Form138
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 1
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'TabControl1
         '
@@ -777,7 +777,7 @@ Partial Public Class Form138
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(0, 0)
         Me.TabPage2.TabIndex = 0
-        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Text = ""
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'ListView1
@@ -792,17 +792,17 @@ Partial Public Class Form138
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'TabControl2
@@ -824,7 +824,7 @@ Partial Public Class Form138
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage4.Size = New System.Drawing.Size(0, 0)
         Me.TabPage4.TabIndex = 0
-        Me.TabPage4.Text = "TabPage4"
+        Me.TabPage4.Text = ""
         Me.TabPage4.UseVisualStyleBackColor = True
         '
         'TabPage5
@@ -834,7 +834,7 @@ Partial Public Class Form138
         Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage5.Size = New System.Drawing.Size(0, 0)
         Me.TabPage5.TabIndex = 1
-        Me.TabPage5.Text = "TabPage5"
+        Me.TabPage5.Text = ""
         Me.TabPage5.UseVisualStyleBackColor = True
         '
         'TabPage6
@@ -844,7 +844,7 @@ Partial Public Class Form138
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage6.Size = New System.Drawing.Size(0, 0)
         Me.TabPage6.TabIndex = 2
-        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Text = ""
         Me.TabPage6.UseVisualStyleBackColor = True
         '
         'TabPage7
@@ -854,7 +854,7 @@ Partial Public Class Form138
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Size = New System.Drawing.Size(0, 0)
         Me.TabPage7.TabIndex = 3
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = ""
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'TabPage1
@@ -864,7 +864,7 @@ Partial Public Class Form138
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Size = New System.Drawing.Size(0, 0)
         Me.TabPage1.TabIndex = 4
-        Me.TabPage1.Text = "TabPage1"
+        Me.TabPage1.Text = ""
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'ToolStrip4
@@ -878,7 +878,7 @@ Partial Public Class Form138
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripComboBox1
         '
@@ -888,27 +888,27 @@ Partial Public Class Form138
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حفظ"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حذف"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "إغلاق"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripTextBox1
         '
@@ -918,7 +918,7 @@ Partial Public Class Form138
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض الكل"
         '
         'TextBox7
         '
@@ -933,7 +933,7 @@ Partial Public Class Form138
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 67
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'TextBox15
         '
@@ -948,7 +948,7 @@ Partial Public Class Form138
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 69
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'TextBox6
         '
@@ -963,7 +963,7 @@ Partial Public Class Form138
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 71
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'TextBox21
         '
@@ -978,7 +978,7 @@ Partial Public Class Form138
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 73
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Button4
         '
@@ -986,7 +986,7 @@ Partial Public Class Form138
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 74
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "حذف الصورة"
         '
         'PictureBox1
         '
@@ -1009,7 +1009,7 @@ Partial Public Class Form138
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 77
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'ComboBox1
         '
@@ -1024,7 +1024,7 @@ Partial Public Class Form138
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 79
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'TextBox1
         '
@@ -1042,87 +1042,87 @@ Partial Public Class Form138
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = ""
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = ""
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = ""
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Text = ""
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
+        Me.ToolStripMenuItem5.Text = ""
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "ToolStripMenuItem6"
+        Me.ToolStripMenuItem6.Text = ""
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Text = "ToolStripMenuItem7"
+        Me.ToolStripMenuItem7.Text = ""
         '
         'ToolStripMenuItem8
         '
         Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Text = "ToolStripMenuItem8"
+        Me.ToolStripMenuItem8.Text = ""
         '
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
+        Me.ToolStripMenuItem9.Text = ""
         '
         'ToolStripMenuItem10
         '
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Text = "ToolStripMenuItem10"
+        Me.ToolStripMenuItem10.Text = ""
         '
         'ToolStripMenuItem11
         '
         Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Text = "ToolStripMenuItem11"
+        Me.ToolStripMenuItem11.Text = ""
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "ToolStripMenuItem12"
+        Me.ToolStripMenuItem12.Text = ""
         '
         'ToolStripMenuItem13
         '
         Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Text = "ToolStripMenuItem13"
+        Me.ToolStripMenuItem13.Text = ""
         '
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = ""
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = ""
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = ""
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = ""
         '
         'ToolStrip2
         '
@@ -1144,7 +1144,7 @@ Partial Public Class Form138
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 83
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'TextBox16
         '
@@ -1159,7 +1159,7 @@ Partial Public Class Form138
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 85
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'TextBox14
         '
@@ -1181,7 +1181,7 @@ Partial Public Class Form138
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 88
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label7
         '
@@ -1189,7 +1189,7 @@ Partial Public Class Form138
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 89
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'TextBox12
         '
@@ -1204,7 +1204,7 @@ Partial Public Class Form138
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 91
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox11
         '
@@ -1219,7 +1219,7 @@ Partial Public Class Form138
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 93
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label4
         '
@@ -1227,7 +1227,7 @@ Partial Public Class Form138
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 94
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'TextBox25
         '
@@ -1264,7 +1264,7 @@ Partial Public Class Form138
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 99
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'MenuStrip1
         '
@@ -1277,32 +1277,32 @@ Partial Public Class Form138
         'أوامرToolStripMenuItem
         '
         Me.أوامرToolStripMenuItem.Name = "أوامرToolStripMenuItem"
-        Me.أوامرToolStripMenuItem.Text = "أوامرToolStripMenuItem"
+        Me.أوامرToolStripMenuItem.Text = "أوامر"
         '
         'جديدToolStripMenuItem
         '
         Me.جديدToolStripMenuItem.Name = "جديدToolStripMenuItem"
-        Me.جديدToolStripMenuItem.Text = "جديدToolStripMenuItem"
+        Me.جديدToolStripMenuItem.Text = "جديد"
         '
         'حفظToolStripMenuItem
         '
         Me.حفظToolStripMenuItem.Name = "حفظToolStripMenuItem"
-        Me.حفظToolStripMenuItem.Text = "حفظToolStripMenuItem"
+        Me.حفظToolStripMenuItem.Text = "حفظ"
         '
         'حذفToolStripMenuItem
         '
         Me.حذفToolStripMenuItem.Name = "حذفToolStripMenuItem"
-        Me.حذفToolStripMenuItem.Text = "حذفToolStripMenuItem"
+        Me.حذفToolStripMenuItem.Text = "حذف"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripComboBox2
         '
@@ -1317,22 +1317,22 @@ Partial Public Class Form138
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "ارسال رسائل للجوال"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "طباعة"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "تحديث"
         '
         'Label77
         '
@@ -1340,7 +1340,7 @@ Partial Public Class Form138
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 101
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'DateTimePicker1
         '
@@ -1362,22 +1362,22 @@ Partial Public Class Form138
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = "ColumnHeader14"
+        Me.ColumnHeader14.Text = ""
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = "ColumnHeader15"
+        Me.ColumnHeader15.Text = ""
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ComboBox12
@@ -1407,7 +1407,7 @@ Partial Public Class Form138
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 107
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'Label27
         '
@@ -1415,7 +1415,7 @@ Partial Public Class Form138
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 108
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'TextBox17
         '
@@ -1430,7 +1430,7 @@ Partial Public Class Form138
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 110
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'TextBox8
         '
@@ -1445,7 +1445,7 @@ Partial Public Class Form138
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 112
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'TextBox5
         '
@@ -1460,7 +1460,7 @@ Partial Public Class Form138
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 114
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'TextBox3
         '
@@ -1475,7 +1475,7 @@ Partial Public Class Form138
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 116
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'TextBox33
         '
@@ -1497,7 +1497,7 @@ Partial Public Class Form138
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 119
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'TextBox29
         '
@@ -1512,7 +1512,7 @@ Partial Public Class Form138
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 121
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'TextBox30
         '
@@ -1562,7 +1562,7 @@ Partial Public Class Form138
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 128
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label18
         '

@@ -216,7 +216,7 @@ Partial Class Form66
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -224,7 +224,7 @@ Partial Class Form66
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'RadioButton6
         '
@@ -232,7 +232,7 @@ Partial Class Form66
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'ListBox7
         '
@@ -268,7 +268,7 @@ Partial Class Form66
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 7
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "اختيار مواد متعددة"
         '
         'Label29
         '
@@ -276,7 +276,7 @@ Partial Class Form66
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 8
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label74
         '
@@ -284,7 +284,7 @@ Partial Class Form66
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 9
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Label40
         '
@@ -292,7 +292,7 @@ Partial Class Form66
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 10
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'ToolStrip2
         '
@@ -305,42 +305,42 @@ Partial Class Form66
         'ToolStripMenuItem22
         '
         Me.ToolStripMenuItem22.Name = "ToolStripMenuItem22"
-        Me.ToolStripMenuItem22.Text = "ToolStripMenuItem22"
+        Me.ToolStripMenuItem22.Text = "حفظ"
         '
         'ToolStripMenuItem23
         '
         Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Text = "ToolStripMenuItem23"
+        Me.ToolStripMenuItem23.Text = ""
         '
         'ToolStripMenuItem24
         '
         Me.ToolStripMenuItem24.Name = "ToolStripMenuItem24"
-        Me.ToolStripMenuItem24.Text = "ToolStripMenuItem24"
+        Me.ToolStripMenuItem24.Text = "طباعة"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
+        Me.ToolStripMenuItem25.Text = "حفظ"
         '
         'ToolStripMenuItem33
         '
         Me.ToolStripMenuItem33.Name = "ToolStripMenuItem33"
-        Me.ToolStripMenuItem33.Text = "ToolStripMenuItem33"
+        Me.ToolStripMenuItem33.Text = ""
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأولى"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابقة"
         '
         'ToolStripTextBox1
         '
@@ -350,32 +350,32 @@ Partial Class Form66
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالية"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخيرة"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'GroupBox23
         '
@@ -383,7 +383,7 @@ Partial Class Form66
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox23.TabIndex = 12
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -392,7 +392,7 @@ Partial Class Form66
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 13
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = ""
         '
         'Button51
         '
@@ -400,7 +400,7 @@ Partial Class Form66
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 14
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -408,7 +408,7 @@ Partial Class Form66
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 15
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -416,7 +416,7 @@ Partial Class Form66
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 16
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -424,7 +424,7 @@ Partial Class Form66
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 17
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -432,7 +432,7 @@ Partial Class Form66
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 18
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'PictureBox1
         '
@@ -454,7 +454,7 @@ Partial Class Form66
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 21
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'ProgressBar2
         '
@@ -476,7 +476,7 @@ Partial Class Form66
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 24
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "مستودع الإخراج"
         '
         'ComboBox3
         '
@@ -491,7 +491,7 @@ Partial Class Form66
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 26
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'ComboBox4
         '
@@ -514,7 +514,7 @@ Partial Class Form66
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 29
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "بحث"
         '
         'TextBox5
         '
@@ -529,7 +529,7 @@ Partial Class Form66
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 31
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'ContextMenuStrip1
         '
@@ -540,22 +540,22 @@ Partial Class Form66
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Text = "ToolStripMenuItem18"
+        Me.ToolStripMenuItem18.Text = "الأسطر"
         '
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = "ToolStripMenuItem15"
+        Me.ToolStripMenuItem15.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = "ToolStripMenuItem16"
+        Me.ToolStripMenuItem16.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem17
         '
         Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Text = "ToolStripMenuItem17"
+        Me.ToolStripMenuItem17.Text = "حذف السطر"
         '
         'MenuStrip1
         '
@@ -568,17 +568,17 @@ Partial Class Form66
         'ToolStripMenuItem
         '
         Me.ToolStripMenuItem.Name = "ToolStripMenuItem"
-        Me.ToolStripMenuItem.Text = "ToolStripMenuItem"
+        Me.ToolStripMenuItem.Text = "ملف"
         '
         'ToolStripMenuItem14
         '
         Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Text = "ToolStripMenuItem14"
+        Me.ToolStripMenuItem14.Text = ""
         '
         'ToolStripMenuItem21
         '
         Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Text = "ToolStripMenuItem21"
+        Me.ToolStripMenuItem21.Text = "جديد"
         '
         'ProgressBar1
         '
@@ -593,7 +593,7 @@ Partial Class Form66
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 34
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'Label6
         '
@@ -601,7 +601,7 @@ Partial Class Form66
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 35
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox3
         '
@@ -616,7 +616,7 @@ Partial Class Form66
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 37
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'TextBox4
         '
@@ -631,7 +631,7 @@ Partial Class Form66
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 39
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'ListView1
         '
@@ -645,12 +645,12 @@ Partial Class Form66
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'Label4
@@ -667,7 +667,7 @@ Partial Class Form66
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 42
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'DateTimePicker1
         '
@@ -687,27 +687,27 @@ Partial Class Form66
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'GroupBox2
         '
@@ -715,7 +715,7 @@ Partial Class Form66
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 45
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         '
         'DataGridView1
         '
@@ -729,52 +729,52 @@ Partial Class Form66
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "رمز المادة"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "اسم المادة"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = "الوصف"
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = "الكمية"
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "الوحدة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "مستودع الإخراج"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Panel3
@@ -796,7 +796,7 @@ Partial Class Form66
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button1
         '
@@ -804,7 +804,7 @@ Partial Class Form66
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'ComboBox1
         '
@@ -819,7 +819,7 @@ Partial Class Form66
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 3
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "تحديد الكل"
         '
         'TextBox10
         '
@@ -840,42 +840,42 @@ Partial Class Form66
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = ""
         Me.ColumnHeader8.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = "ColumnHeader9"
+        Me.ColumnHeader9.Text = ""
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = "ColumnHeader10"
+        Me.ColumnHeader10.Text = ""
         Me.ColumnHeader10.Width = 100
         '
         'Label44
@@ -884,7 +884,7 @@ Partial Class Form66
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 49
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Panel4
         '
@@ -899,7 +899,7 @@ Partial Class Form66
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 51
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'ComboBox11
         '
@@ -914,7 +914,7 @@ Partial Class Form66
         Me.Label212.Name = "Label212"
         Me.Label212.Size = New System.Drawing.Size(120, 20)
         Me.Label212.TabIndex = 53
-        Me.Label212.Text = "Label212"
+        Me.Label212.Text = ""
         '
         'Label213
         '
@@ -922,7 +922,7 @@ Partial Class Form66
         Me.Label213.Name = "Label213"
         Me.Label213.Size = New System.Drawing.Size(120, 20)
         Me.Label213.TabIndex = 54
-        Me.Label213.Text = "Label213"
+        Me.Label213.Text = ""
         '
         'Label210
         '
@@ -930,7 +930,7 @@ Partial Class Form66
         Me.Label210.Name = "Label210"
         Me.Label210.Size = New System.Drawing.Size(120, 20)
         Me.Label210.TabIndex = 55
-        Me.Label210.Text = "Label210"
+        Me.Label210.Text = ""
         '
         'Label211
         '
@@ -938,7 +938,7 @@ Partial Class Form66
         Me.Label211.Name = "Label211"
         Me.Label211.Size = New System.Drawing.Size(120, 20)
         Me.Label211.TabIndex = 56
-        Me.Label211.Text = "Label211"
+        Me.Label211.Text = ""
         '
         'Label208
         '
@@ -946,7 +946,7 @@ Partial Class Form66
         Me.Label208.Name = "Label208"
         Me.Label208.Size = New System.Drawing.Size(120, 20)
         Me.Label208.TabIndex = 57
-        Me.Label208.Text = "Label208"
+        Me.Label208.Text = ""
         '
         'Label209
         '
@@ -954,7 +954,7 @@ Partial Class Form66
         Me.Label209.Name = "Label209"
         Me.Label209.Size = New System.Drawing.Size(120, 20)
         Me.Label209.TabIndex = 58
-        Me.Label209.Text = "Label209"
+        Me.Label209.Text = ""
         '
         'Label205
         '
@@ -962,7 +962,7 @@ Partial Class Form66
         Me.Label205.Name = "Label205"
         Me.Label205.Size = New System.Drawing.Size(120, 20)
         Me.Label205.TabIndex = 59
-        Me.Label205.Text = "Label205"
+        Me.Label205.Text = ""
         '
         'Label206
         '
@@ -970,7 +970,7 @@ Partial Class Form66
         Me.Label206.Name = "Label206"
         Me.Label206.Size = New System.Drawing.Size(120, 20)
         Me.Label206.TabIndex = 60
-        Me.Label206.Text = "Label206"
+        Me.Label206.Text = ""
         '
         'Label203
         '
@@ -978,7 +978,7 @@ Partial Class Form66
         Me.Label203.Name = "Label203"
         Me.Label203.Size = New System.Drawing.Size(120, 20)
         Me.Label203.TabIndex = 61
-        Me.Label203.Text = "Label203"
+        Me.Label203.Text = ""
         '
         'Label204
         '
@@ -986,7 +986,7 @@ Partial Class Form66
         Me.Label204.Name = "Label204"
         Me.Label204.Size = New System.Drawing.Size(120, 20)
         Me.Label204.TabIndex = 62
-        Me.Label204.Text = "Label204"
+        Me.Label204.Text = ""
         '
         'Label201
         '
@@ -994,7 +994,7 @@ Partial Class Form66
         Me.Label201.Name = "Label201"
         Me.Label201.Size = New System.Drawing.Size(120, 20)
         Me.Label201.TabIndex = 63
-        Me.Label201.Text = "Label201"
+        Me.Label201.Text = ""
         '
         'Label202
         '
@@ -1002,7 +1002,7 @@ Partial Class Form66
         Me.Label202.Name = "Label202"
         Me.Label202.Size = New System.Drawing.Size(120, 20)
         Me.Label202.TabIndex = 64
-        Me.Label202.Text = "Label202"
+        Me.Label202.Text = ""
         '
         'Label199
         '
@@ -1010,7 +1010,7 @@ Partial Class Form66
         Me.Label199.Name = "Label199"
         Me.Label199.Size = New System.Drawing.Size(120, 20)
         Me.Label199.TabIndex = 65
-        Me.Label199.Text = "Label199"
+        Me.Label199.Text = ""
         '
         'Label200
         '
@@ -1018,7 +1018,7 @@ Partial Class Form66
         Me.Label200.Name = "Label200"
         Me.Label200.Size = New System.Drawing.Size(120, 20)
         Me.Label200.TabIndex = 66
-        Me.Label200.Text = "Label200"
+        Me.Label200.Text = ""
         '
         'Label197
         '
@@ -1026,7 +1026,7 @@ Partial Class Form66
         Me.Label197.Name = "Label197"
         Me.Label197.Size = New System.Drawing.Size(120, 20)
         Me.Label197.TabIndex = 67
-        Me.Label197.Text = "Label197"
+        Me.Label197.Text = ""
         '
         'Label198
         '
@@ -1034,7 +1034,7 @@ Partial Class Form66
         Me.Label198.Name = "Label198"
         Me.Label198.Size = New System.Drawing.Size(120, 20)
         Me.Label198.TabIndex = 68
-        Me.Label198.Text = "Label198"
+        Me.Label198.Text = ""
         '
         'Label195
         '
@@ -1042,7 +1042,7 @@ Partial Class Form66
         Me.Label195.Name = "Label195"
         Me.Label195.Size = New System.Drawing.Size(120, 20)
         Me.Label195.TabIndex = 69
-        Me.Label195.Text = "Label195"
+        Me.Label195.Text = ""
         '
         'Label196
         '
@@ -1050,7 +1050,7 @@ Partial Class Form66
         Me.Label196.Name = "Label196"
         Me.Label196.Size = New System.Drawing.Size(120, 20)
         Me.Label196.TabIndex = 70
-        Me.Label196.Text = "Label196"
+        Me.Label196.Text = ""
         '
         'Label194
         '
@@ -1058,7 +1058,7 @@ Partial Class Form66
         Me.Label194.Name = "Label194"
         Me.Label194.Size = New System.Drawing.Size(120, 20)
         Me.Label194.TabIndex = 71
-        Me.Label194.Text = "Label194"
+        Me.Label194.Text = ""
         '
         'Label193
         '
@@ -1066,7 +1066,7 @@ Partial Class Form66
         Me.Label193.Name = "Label193"
         Me.Label193.Size = New System.Drawing.Size(120, 20)
         Me.Label193.TabIndex = 72
-        Me.Label193.Text = "Label193"
+        Me.Label193.Text = ""
         '
         'Button12
         '
@@ -1074,7 +1074,7 @@ Partial Class Form66
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 73
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "بطاقة المادة"
         '
         'Label24
         '
@@ -1082,7 +1082,7 @@ Partial Class Form66
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 74
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label31
         '
@@ -1098,7 +1098,7 @@ Partial Class Form66
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 76
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'Process1
         '
