@@ -172,7 +172,7 @@ Partial Class Form16
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 0
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "كل الحركات"
         '
         'RadioButton2
         '
@@ -180,7 +180,7 @@ Partial Class Form16
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "الحركات الدائنة"
         '
         'RadioButton1
         '
@@ -188,7 +188,7 @@ Partial Class Form16
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 2
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "الحركات المدينة"
         '
         'CheckBox1
         '
@@ -196,7 +196,7 @@ Partial Class Form16
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 3
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إظهار الشيكات"
         '
         'CheckBox4
         '
@@ -204,7 +204,7 @@ Partial Class Form16
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 4
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "الحسابات الفرعية"
         '
         'CheckBox3
         '
@@ -212,7 +212,7 @@ Partial Class Form16
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 5
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "إظهار رمز الحساب"
         '
         'CheckBox5
         '
@@ -220,7 +220,7 @@ Partial Class Form16
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 6
-        Me.CheckBox5.Text = "CheckBox5"
+        Me.CheckBox5.Text = "إظهار الملاحظات"
         '
         'ComboBox6
         '
@@ -236,7 +236,7 @@ Partial Class Form16
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 8
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = "منع التعديل"
         '
         'Button6
         '
@@ -244,7 +244,7 @@ Partial Class Form16
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 9
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "مطابقة رصيد الحساب"
         '
         'ComboBox5
         '
@@ -259,7 +259,7 @@ Partial Class Form16
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 11
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'ProgressBar1
         '
@@ -318,7 +318,7 @@ Partial Class Form16
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton6
         '
@@ -326,7 +326,7 @@ Partial Class Form16
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 1
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'Panel2
         '
@@ -341,7 +341,7 @@ Partial Class Form16
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox7.TabIndex = 20
-        Me.CheckBox7.Text = "CheckBox7"
+        Me.CheckBox7.Text = "تحديث"
         '
         'CheckBox8
         '
@@ -349,7 +349,7 @@ Partial Class Form16
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 21
-        Me.CheckBox8.Text = "CheckBox8"
+        Me.CheckBox8.Text = "إظهار المرفقات"
         '
         'ListBox2
         '
@@ -388,7 +388,7 @@ Partial Class Form16
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 26
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label23
         '
@@ -404,7 +404,7 @@ Partial Class Form16
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 28
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'CheckBox2
         '
@@ -412,7 +412,7 @@ Partial Class Form16
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 29
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "إظهار الرصيد السابق"
         '
         'DateTimePicker2
         '
@@ -432,27 +432,27 @@ Partial Class Form16
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "إظهار السند"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'DateTimePicker1
         '
@@ -494,122 +494,122 @@ Partial Class Form16
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "التاريخ"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "مدين"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "دائن"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "البيان"
         Me.Column13.Name = "Column13"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الرصيد"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = "نوع السند"
         Me.Column14.Name = "Column14"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "رقم السند"
         Me.Column15.Name = "Column15"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "ملاحظات"
         Me.Column7.Name = "Column7"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "الفرع"
         Me.Column6.Name = "Column6"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "رمز الحساب"
         Me.Column8.Name = "Column8"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "التسلسل"
         Me.Column9.Name = "Column9"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "المرفقات"
         Me.Column17.Name = "Column17"
         '
         'Label10
@@ -618,7 +618,7 @@ Partial Class Form16
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 37
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "عرض الحسابات"
         '
         'Button5
         '
@@ -626,7 +626,7 @@ Partial Class Form16
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 38
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "بحث"
         '
         'TextBox5
         '
@@ -696,7 +696,7 @@ Partial Class Form16
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 47
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بداية السنة"
         '
         'Button4
         '
@@ -704,7 +704,7 @@ Partial Class Form16
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 48
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "اليوم"
         '
         'Button3
         '
@@ -712,7 +712,7 @@ Partial Class Form16
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 49
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اليوم التالي"
         '
         'Button2
         '
@@ -720,7 +720,7 @@ Partial Class Form16
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 50
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اليوم السابق"
         '
         'Label9
         '
@@ -728,7 +728,7 @@ Partial Class Form16
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 51
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Process1
         '

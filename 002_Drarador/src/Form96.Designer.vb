@@ -278,7 +278,7 @@ Partial Class Form96
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 2
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label6
         '
@@ -286,7 +286,7 @@ Partial Class Form96
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 3
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label9
         '
@@ -294,7 +294,7 @@ Partial Class Form96
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 4
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label13
         '
@@ -302,7 +302,7 @@ Partial Class Form96
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 5
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label14
         '
@@ -310,7 +310,7 @@ Partial Class Form96
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 6
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'Label15
         '
@@ -318,7 +318,7 @@ Partial Class Form96
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 7
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label16
         '
@@ -326,7 +326,7 @@ Partial Class Form96
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 8
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label17
         '
@@ -334,7 +334,7 @@ Partial Class Form96
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 9
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'CheckBox1
         '
@@ -342,7 +342,7 @@ Partial Class Form96
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 10
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "إظهار الشيكات"
         '
         'Label20
         '
@@ -350,7 +350,7 @@ Partial Class Form96
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 11
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label21
         '
@@ -366,7 +366,7 @@ Partial Class Form96
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 13
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label23
         '
@@ -382,7 +382,7 @@ Partial Class Form96
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 15
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label27
         '
@@ -390,7 +390,7 @@ Partial Class Form96
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 16
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'RadioButton3
         '
@@ -399,7 +399,7 @@ Partial Class Form96
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 17
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "كل الحركات"
         '
         'RadioButton2
         '
@@ -407,7 +407,7 @@ Partial Class Form96
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 18
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "الحركات الدائنة"
         '
         'RadioButton1
         '
@@ -415,7 +415,7 @@ Partial Class Form96
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 19
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "الحركات المدينة"
         '
         'ContextMenu1
         '
@@ -424,7 +424,7 @@ Partial Class Form96
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = "إظهار السند"
         '
         'CheckBox2
         '
@@ -432,7 +432,7 @@ Partial Class Form96
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 20
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "إظهار الرصيد السابق"
         '
         'CheckBox3
         '
@@ -440,7 +440,7 @@ Partial Class Form96
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 21
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = ""
         '
         'DateTimePicker2
         '
@@ -460,22 +460,22 @@ Partial Class Form96
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "معاينة"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'Label12
         '
@@ -483,7 +483,7 @@ Partial Class Form96
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 24
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Label1
         '
@@ -491,7 +491,7 @@ Partial Class Form96
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 25
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'Label2
         '
@@ -499,7 +499,7 @@ Partial Class Form96
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 26
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'Label3
         '
@@ -507,7 +507,7 @@ Partial Class Form96
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 27
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'Label5
         '
@@ -515,7 +515,7 @@ Partial Class Form96
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 28
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label7
         '
@@ -523,7 +523,7 @@ Partial Class Form96
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 29
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Label8
         '
@@ -531,7 +531,7 @@ Partial Class Form96
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 30
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'DateTimePicker1
         '
@@ -574,12 +574,12 @@ Partial Class Form96
         'أوامرToolStripMenuItem
         '
         Me.أوامرToolStripMenuItem.Name = "أوامرToolStripMenuItem"
-        Me.أوامرToolStripMenuItem.Text = "أوامرToolStripMenuItem"
+        Me.أوامرToolStripMenuItem.Text = "أوامر"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = ""
         '
         'ComboBox5
         '
@@ -594,7 +594,7 @@ Partial Class Form96
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 37
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'TextBox2
         '
@@ -609,7 +609,7 @@ Partial Class Form96
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 39
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'DataGridView2
         '
@@ -623,77 +623,77 @@ Partial Class Form96
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = "التاريخ"
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = "مدين"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = "دائن"
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = "البيان"
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = "الرصيد"
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = "رقم السند"
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "نوع السند"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'CheckBox4
@@ -702,7 +702,7 @@ Partial Class Form96
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 41
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = ""
         '
         'ContextMenuStrip1
         '
@@ -713,7 +713,7 @@ Partial Class Form96
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "إظهار السند"
         '
         'ListBox2
         '
