@@ -224,7 +224,7 @@ Partial Class Form153
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 0
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "بدون الرصيد الافتتاحي"
         '
         'Label39
         '
@@ -232,7 +232,7 @@ Partial Class Form153
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 1
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -240,7 +240,7 @@ Partial Class Form153
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 2
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Label41
         '
@@ -248,7 +248,7 @@ Partial Class Form153
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 3
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Button5
         '
@@ -256,7 +256,7 @@ Partial Class Form153
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 4
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "بحث"
         '
         'Label42
         '
@@ -264,7 +264,7 @@ Partial Class Form153
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 5
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'TextBox5
         '
@@ -290,7 +290,7 @@ Partial Class Form153
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'RadioButton2
         '
@@ -298,7 +298,7 @@ Partial Class Form153
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'RadioButton3
         '
@@ -306,7 +306,7 @@ Partial Class Form153
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = ""
         '
         'Panel3
         '
@@ -324,7 +324,7 @@ Partial Class Form153
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton6
         '
@@ -332,7 +332,7 @@ Partial Class Form153
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 1
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'RadioButton7
         '
@@ -340,7 +340,7 @@ Partial Class Form153
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 2
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'Button2
         '
@@ -348,7 +348,7 @@ Partial Class Form153
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 8
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اليوم السابق"
         '
         'Button1
         '
@@ -356,7 +356,7 @@ Partial Class Form153
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 9
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بداية السنة"
         '
         'Button4
         '
@@ -364,7 +364,7 @@ Partial Class Form153
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 10
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "اليوم"
         '
         'Button3
         '
@@ -372,7 +372,7 @@ Partial Class Form153
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 11
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اليوم التالي"
         '
         'Button6
         '
@@ -380,7 +380,7 @@ Partial Class Form153
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 12
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "دفتر يومية محاسبية"
         '
         'ContextMenuStrip1
         '
@@ -391,7 +391,7 @@ Partial Class Form153
         'ToolStripMenuItem45
         '
         Me.ToolStripMenuItem45.Name = "ToolStripMenuItem45"
-        Me.ToolStripMenuItem45.Text = "ToolStripMenuItem45"
+        Me.ToolStripMenuItem45.Text = "دفتر استاذ للحساب"
         '
         'CheckBox3
         '
@@ -399,7 +399,7 @@ Partial Class Form153
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 13
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = ""
         '
         'CheckBox4
         '
@@ -407,7 +407,7 @@ Partial Class Form153
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 14
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "مطابقة الحسابات"
         '
         'Label43
         '
@@ -445,7 +445,7 @@ Partial Class Form153
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 19
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "إضافة"
         '
         'Button7
         '
@@ -453,7 +453,7 @@ Partial Class Form153
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 20
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إضافة"
         '
         'TabControl1
         '
@@ -471,7 +471,7 @@ Partial Class Form153
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Size = New System.Drawing.Size(0, 0)
         Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = "TabPage1"
+        Me.TabPage1.Text = "ميزان المراجعة"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'TabPage2
@@ -481,7 +481,7 @@ Partial Class Form153
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(0, 0)
         Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Text = "المطابقة"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'DataGridView2
@@ -496,42 +496,42 @@ Partial Class Form153
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = ""
         Me.Column18.Name = "Column18"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Label45
@@ -540,7 +540,7 @@ Partial Class Form153
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 23
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "بحث"
         '
         'TextBox4
         '
@@ -563,7 +563,7 @@ Partial Class Form153
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 26
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label47
         '
@@ -579,7 +579,7 @@ Partial Class Form153
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 28
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'ListBox7
         '
@@ -608,7 +608,7 @@ Partial Class Form153
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 32
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "بحث"
         '
         'Panel2
         '
@@ -625,7 +625,7 @@ Partial Class Form153
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 0
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = ""
         '
         'RadioButton4
         '
@@ -633,7 +633,7 @@ Partial Class Form153
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 1
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = ""
         '
         'RadioButton9
         '
@@ -641,7 +641,7 @@ Partial Class Form153
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 34
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = ""
         '
         'Label25
         '
@@ -649,7 +649,7 @@ Partial Class Form153
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 35
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'Label26
         '
@@ -657,7 +657,7 @@ Partial Class Form153
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 36
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label28
         '
@@ -697,7 +697,7 @@ Partial Class Form153
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 41
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Label11
         '
@@ -721,7 +721,7 @@ Partial Class Form153
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 44
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label17
         '
@@ -745,7 +745,7 @@ Partial Class Form153
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 47
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label24
         '
@@ -753,7 +753,7 @@ Partial Class Form153
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 48
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label14
         '
@@ -761,7 +761,7 @@ Partial Class Form153
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 49
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'Label22
         '
@@ -801,7 +801,7 @@ Partial Class Form153
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 54
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label7
         '
@@ -809,7 +809,7 @@ Partial Class Form153
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 55
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'CheckBox1
         '
@@ -817,7 +817,7 @@ Partial Class Form153
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 56
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'DataGridView1
         '
@@ -831,117 +831,117 @@ Partial Class Form153
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رقم الحساب"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم الحساب"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "مدين أول المدة"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "دائن أول المدة"
         Me.Column13.Name = "Column13"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "مجموع المدين"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = "مجموع الدائن"
         Me.Column14.Name = "Column14"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الرصيد المدين"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "الرصيد الدائن"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "رمز الحساب"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DateTimePicker2
@@ -964,7 +964,7 @@ Partial Class Form153
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 60
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'ToolStrip1
         '
@@ -977,22 +977,22 @@ Partial Class Form153
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'TextBox1
         '
@@ -1007,7 +1007,7 @@ Partial Class Form153
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 63
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label8
         '
@@ -1015,7 +1015,7 @@ Partial Class Form153
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 64
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'ListBox1
         '
@@ -1038,7 +1038,7 @@ Partial Class Form153
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 67
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "الكل"
         '
         'Label5
         '
@@ -1046,7 +1046,7 @@ Partial Class Form153
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 68
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "المستوى 5"
         '
         'Label4
         '
@@ -1054,7 +1054,7 @@ Partial Class Form153
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 69
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "المستوى 4"
         '
         'Label3
         '
@@ -1062,7 +1062,7 @@ Partial Class Form153
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 70
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "المستوى 3"
         '
         'Label2
         '
@@ -1070,7 +1070,7 @@ Partial Class Form153
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 71
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "المستوى 2"
         '
         'Label1
         '
@@ -1078,7 +1078,7 @@ Partial Class Form153
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 72
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "المستوى 1"
         '
         'Label21
         '
@@ -1134,7 +1134,7 @@ Partial Class Form153
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 79
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label38
         '
@@ -1142,7 +1142,7 @@ Partial Class Form153
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 80
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'ProgressBar1
         '
@@ -1157,7 +1157,7 @@ Partial Class Form153
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton10.TabIndex = 82
-        Me.RadioButton10.Text = "RadioButton10"
+        Me.RadioButton10.Text = ""
         '
         'Process1
         '

@@ -131,127 +131,127 @@ Partial Class Form233
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "التاريخ"
         Me.Column2.Name = "Column2"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الحساب"
         Me.Column4.Name = "Column4"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "النوع"
         Me.Column3.Name = "Column3"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "رقم السند"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "رقم المستند"
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "الكمية"
         Me.Column7.Name = "Column7"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = "الكلفة"
         Me.Column21.Name = "Column21"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الوحدة"
         Me.Column8.Name = "Column8"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "الوارد"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "الصادر"
         Me.Column13.Name = "Column13"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = "الرصيد"
         Me.Column14.Name = "Column14"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "المستودع"
         Me.Column17.Name = "Column17"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "الخصم"
         Me.Column1.Name = "Column1"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
@@ -261,22 +261,22 @@ Partial Class Form233
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGrid1
@@ -293,7 +293,7 @@ Partial Class Form233
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 3
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = "فواتير الاستيراد"
         '
         'RadioButton8
         '
@@ -301,7 +301,7 @@ Partial Class Form233
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 4
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "تصنيع إخراج"
         '
         'RadioButton7
         '
@@ -309,7 +309,7 @@ Partial Class Form233
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 5
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "مناقلة إدخال"
         '
         'RadioButton6
         '
@@ -317,7 +317,7 @@ Partial Class Form233
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 6
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "أول مدة"
         '
         'RadioButton5
         '
@@ -325,7 +325,7 @@ Partial Class Form233
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 7
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "مرتجع الشراء"
         '
         'RadioButton4
         '
@@ -333,7 +333,7 @@ Partial Class Form233
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 8
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "المشتريات"
         '
         'RadioButton3
         '
@@ -341,7 +341,7 @@ Partial Class Form233
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 9
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "مرتجع المبيعات"
         '
         'RadioButton2
         '
@@ -349,7 +349,7 @@ Partial Class Form233
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 10
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "المبيعات"
         '
         'RadioButton1
         '
@@ -357,7 +357,7 @@ Partial Class Form233
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 11
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "كل الحركات"
         '
         'DateTimePicker3
         '
@@ -372,7 +372,7 @@ Partial Class Form233
         Me.CheckBox16.Name = "CheckBox16"
         Me.CheckBox16.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox16.TabIndex = 13
-        Me.CheckBox16.Text = "CheckBox16"
+        Me.CheckBox16.Text = "إظهار المستودع"
         '
         'CheckBox15
         '
@@ -380,7 +380,7 @@ Partial Class Form233
         Me.CheckBox15.Name = "CheckBox15"
         Me.CheckBox15.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox15.TabIndex = 14
-        Me.CheckBox15.Text = "CheckBox15"
+        Me.CheckBox15.Text = "إظهار الكلفة"
         '
         'PictureBox1
         '
@@ -440,27 +440,27 @@ Partial Class Form233
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "إظهار المستند"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'TextBox1
         '
@@ -496,7 +496,7 @@ Partial Class Form233
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 26
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "المستودعات"
         '
         'ListView2
         '
@@ -522,7 +522,7 @@ Partial Class Form233
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 29
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label17
         '
@@ -538,7 +538,7 @@ Partial Class Form233
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 31
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label28
         '
@@ -546,7 +546,7 @@ Partial Class Form233
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 32
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'CheckBox1
         '
@@ -554,7 +554,7 @@ Partial Class Form233
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 33
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'ContextMenu1
         '
@@ -563,7 +563,7 @@ Partial Class Form233
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = "إظهار المستند"
         '
         'Label2
         '
@@ -571,7 +571,7 @@ Partial Class Form233
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 34
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "المواد"
         '
         'CheckBox3
         '
@@ -579,7 +579,7 @@ Partial Class Form233
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 35
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = ""
         '
         'PictureBox2
         '
@@ -642,7 +642,7 @@ Partial Class Form233
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 43
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "إظهار الرصيد السابق"
         '
         'ProgressBar1
         '

@@ -143,117 +143,117 @@ Partial Class Form35
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "النوع"
         Me.Column3.Name = "Column3"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = "رقم السند"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "رقم المستند"
         Me.Column6.Name = "Column6"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = "الربح الإجمالي"
         Me.Column22.Name = "Column22"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "الكمية"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الوحدة"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = "السعر"
         Me.Column9.Name = "Column9"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "الخصم"
         Me.Column18.Name = "Column18"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = "الإجمالي"
         Me.Column19.Name = "Column19"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
         Me.Column10.Name = "Column10"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = "الوارد"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = "الصادر"
         Me.Column13.Name = "Column13"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = "السعر الوسطي"
         Me.Column11.Name = "Column11"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = "المستودع"
         Me.Column17.Name = "Column17"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "الخصم"
         Me.Column1.Name = "Column1"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = "الكلفة"
         Me.Column21.Name = "Column21"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الربح"
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "التاريخ"
         Me.Column2.Name = "Column2"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "الحساب"
         Me.Column4.Name = "Column4"
         '
         'Label3
@@ -270,7 +270,7 @@ Partial Class Form35
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 3
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "كل الحركات"
         '
         'RadioButton2
         '
@@ -278,7 +278,7 @@ Partial Class Form35
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 4
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = "المبيعات"
         '
         'RadioButton9
         '
@@ -286,7 +286,7 @@ Partial Class Form35
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 5
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = "فواتير الاستيراد"
         '
         'RadioButton8
         '
@@ -294,7 +294,7 @@ Partial Class Form35
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 6
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "تصنيع إخراج"
         '
         'RadioButton7
         '
@@ -302,7 +302,7 @@ Partial Class Form35
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 7
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "مناقلة إدخال"
         '
         'RadioButton6
         '
@@ -310,7 +310,7 @@ Partial Class Form35
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 8
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "أول مدة"
         '
         'RadioButton5
         '
@@ -318,7 +318,7 @@ Partial Class Form35
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 9
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "مرتجع الشراء"
         '
         'RadioButton4
         '
@@ -326,7 +326,7 @@ Partial Class Form35
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 10
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "المشتريات"
         '
         'RadioButton3
         '
@@ -334,7 +334,7 @@ Partial Class Form35
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 11
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "مرتجع المبيعات"
         '
         'Label14
         '
@@ -366,7 +366,7 @@ Partial Class Form35
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 15
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'CheckBox2
         '
@@ -374,7 +374,7 @@ Partial Class Form35
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 16
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "إظهار الأرباح"
         '
         'CheckBox15
         '
@@ -382,7 +382,7 @@ Partial Class Form35
         Me.CheckBox15.Name = "CheckBox15"
         Me.CheckBox15.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox15.TabIndex = 17
-        Me.CheckBox15.Text = "CheckBox15"
+        Me.CheckBox15.Text = "إظهار الكلفة"
         '
         'CheckBox16
         '
@@ -390,7 +390,7 @@ Partial Class Form35
         Me.CheckBox16.Name = "CheckBox16"
         Me.CheckBox16.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox16.TabIndex = 18
-        Me.CheckBox16.Text = "CheckBox16"
+        Me.CheckBox16.Text = "إظهار المستودع"
         '
         'PictureBox1
         '
@@ -405,7 +405,7 @@ Partial Class Form35
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 20
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بداية السنة"
         '
         'DateTimePicker3
         '
@@ -434,7 +434,7 @@ Partial Class Form35
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 24
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "المستودعات"
         '
         'ListBox2
         '
@@ -469,27 +469,27 @@ Partial Class Form35
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Text = "إظهار المستند"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'Label25
         '
@@ -523,7 +523,7 @@ Partial Class Form35
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 32
-        Me.CheckBox5.Text = "CheckBox5"
+        Me.CheckBox5.Text = "إظهار الربح الإجمالي"
         '
         'CheckBox6
         '
@@ -531,7 +531,7 @@ Partial Class Form35
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 33
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = ""
         '
         'ComboBox3
         '
@@ -547,7 +547,7 @@ Partial Class Form35
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = "إظهار المستند"
         '
         'CheckBox3
         '
@@ -555,7 +555,7 @@ Partial Class Form35
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 35
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = ""
         '
         'PictureBox2
         '
@@ -618,7 +618,7 @@ Partial Class Form35
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 43
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "إظهار الرصيد السابق"
         '
         'ProgressBar1
         '
@@ -657,7 +657,7 @@ Partial Class Form35
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 48
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "اليوم"
         '
         'Button3
         '
@@ -665,7 +665,7 @@ Partial Class Form35
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 49
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اليوم التالي"
         '
         'Button2
         '
@@ -673,7 +673,7 @@ Partial Class Form35
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 50
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اليوم السابق"
         '
         'Label2
         '
@@ -681,7 +681,7 @@ Partial Class Form35
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 51
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "المواد"
         '
         'Process1
         '
