@@ -150,117 +150,117 @@ Partial Class Form165
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = ""
         Me.Column18.Name = "Column18"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "Column23"
+        Me.Column23.HeaderText = ""
         Me.Column23.Name = "Column23"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "Column26"
+        Me.Column26.HeaderText = ""
         Me.Column26.Name = "Column26"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = ""
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column24
         '
-        Me.Column24.HeaderText = "Column24"
+        Me.Column24.HeaderText = ""
         Me.Column24.Name = "Column24"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "Column25"
+        Me.Column25.HeaderText = ""
         Me.Column25.Name = "Column25"
         '
         'Label6
@@ -269,7 +269,7 @@ Partial Class Form165
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 1
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label11
         '
@@ -277,7 +277,7 @@ Partial Class Form165
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 2
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label12
         '
@@ -285,7 +285,7 @@ Partial Class Form165
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 3
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Label13
         '
@@ -293,7 +293,7 @@ Partial Class Form165
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 4
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label14
         '
@@ -301,7 +301,7 @@ Partial Class Form165
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 5
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'Label16
         '
@@ -309,7 +309,7 @@ Partial Class Form165
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 6
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label17
         '
@@ -317,7 +317,7 @@ Partial Class Form165
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 7
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'Button5
         '
@@ -325,7 +325,7 @@ Partial Class Form165
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 8
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "عرض تحليل المبيعات"
         '
         'TextBox1
         '
@@ -355,7 +355,7 @@ Partial Class Form165
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 12
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Label31
         '
@@ -363,7 +363,7 @@ Partial Class Form165
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 13
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Label32
         '
@@ -371,7 +371,7 @@ Partial Class Form165
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 14
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label36
         '
@@ -379,7 +379,7 @@ Partial Class Form165
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 15
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label40
         '
@@ -387,7 +387,7 @@ Partial Class Form165
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 16
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Label41
         '
@@ -395,7 +395,7 @@ Partial Class Form165
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 17
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label42
         '
@@ -403,7 +403,7 @@ Partial Class Form165
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 18
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label43
         '
@@ -411,7 +411,7 @@ Partial Class Form165
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 19
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Label44
         '
@@ -419,7 +419,7 @@ Partial Class Form165
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 20
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Label45
         '
@@ -427,7 +427,7 @@ Partial Class Form165
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 21
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label46
         '
@@ -435,7 +435,7 @@ Partial Class Form165
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 22
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label47
         '
@@ -443,7 +443,7 @@ Partial Class Form165
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 23
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label48
         '
@@ -451,7 +451,7 @@ Partial Class Form165
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 24
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Label49
         '
@@ -459,7 +459,7 @@ Partial Class Form165
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 25
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'ToolStrip1
         '
@@ -472,17 +472,17 @@ Partial Class Form165
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'DateTimePicker2
         '
@@ -540,7 +540,7 @@ Partial Class Form165
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'ComboBox6
         '
@@ -577,7 +577,7 @@ Partial Class Form165
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 39
-        Me.CheckBox8.Text = "CheckBox8"
+        Me.CheckBox8.Text = ""
         '
         'DateTimePicker3
         '
@@ -606,12 +606,12 @@ Partial Class Form165
         'TabItem1
         '
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = ""
         '
         'TabItem2
         '
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = ""
         '
         'CheckBox9
         '
@@ -619,7 +619,7 @@ Partial Class Form165
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox9.TabIndex = 43
-        Me.CheckBox9.Text = "CheckBox9"
+        Me.CheckBox9.Text = ""
         '
         'Label25
         '
@@ -627,7 +627,7 @@ Partial Class Form165
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 44
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'Label26
         '
@@ -635,7 +635,7 @@ Partial Class Form165
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 45
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label27
         '
@@ -643,7 +643,7 @@ Partial Class Form165
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 46
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label37
         '
@@ -651,7 +651,7 @@ Partial Class Form165
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 47
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label50
         '
@@ -659,7 +659,7 @@ Partial Class Form165
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 48
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -667,7 +667,7 @@ Partial Class Form165
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 49
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label52
         '
@@ -675,7 +675,7 @@ Partial Class Form165
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 50
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -683,7 +683,7 @@ Partial Class Form165
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 51
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'Label54
         '
@@ -691,11 +691,11 @@ Partial Class Form165
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 52
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'Label22
@@ -704,7 +704,7 @@ Partial Class Form165
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 53
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label24
         '
@@ -712,7 +712,7 @@ Partial Class Form165
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 54
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label38
         '
@@ -720,7 +720,7 @@ Partial Class Form165
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 55
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label39
         '
@@ -728,7 +728,7 @@ Partial Class Form165
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 56
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label28
         '
@@ -736,7 +736,7 @@ Partial Class Form165
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 57
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Label29
         '
@@ -744,7 +744,7 @@ Partial Class Form165
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 58
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'DataGridView1
         '
@@ -758,17 +758,17 @@ Partial Class Form165
         '
         'DataGridViewTextBoxColumn27
         '
-        Me.DataGridViewTextBoxColumn27.HeaderText = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.HeaderText = ""
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         '
         'DataGridViewTextBoxColumn28
         '
-        Me.DataGridViewTextBoxColumn28.HeaderText = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.HeaderText = ""
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         '
         'DataGridViewTextBoxColumn29
         '
-        Me.DataGridViewTextBoxColumn29.HeaderText = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.HeaderText = ""
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
         '
         'Button1
@@ -777,7 +777,7 @@ Partial Class Form165
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 60
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بداية السنة"
         '
         'Button4
         '
@@ -785,7 +785,7 @@ Partial Class Form165
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 61
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "اليوم"
         '
         'Button2
         '
@@ -793,7 +793,7 @@ Partial Class Form165
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 62
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اليوم السابق"
         '
         'Button3
         '
@@ -801,7 +801,7 @@ Partial Class Form165
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 63
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اليوم التالي"
         '
         'Button6
         '
@@ -809,7 +809,7 @@ Partial Class Form165
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 64
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "بحث"
         '
         'Form165
         '

@@ -262,12 +262,12 @@ Partial Class Form19
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'ProgressBar1
@@ -290,7 +290,7 @@ Partial Class Form19
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 9
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "اليوم"
         '
         'Button3
         '
@@ -298,7 +298,7 @@ Partial Class Form19
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 10
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اليوم التالي"
         '
         'Button2
         '
@@ -306,7 +306,7 @@ Partial Class Form19
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 11
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اليوم السابق"
         '
         'Button1
         '
@@ -314,16 +314,16 @@ Partial Class Form19
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 12
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بداية السنة"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'PictureBox1
@@ -354,57 +354,57 @@ Partial Class Form19
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = ""
         Me.Column19.Name = "Column19"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'Panel3
@@ -428,62 +428,62 @@ Partial Class Form19
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'Column30
         '
-        Me.Column30.HeaderText = "Column30"
+        Me.Column30.HeaderText = ""
         Me.Column30.Name = "Column30"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "Column36"
+        Me.Column36.HeaderText = ""
         Me.Column36.Name = "Column36"
         '
         'Column37
         '
-        Me.Column37.HeaderText = "Column37"
+        Me.Column37.HeaderText = ""
         Me.Column37.Name = "Column37"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "Column31"
+        Me.Column31.HeaderText = ""
         Me.Column31.Name = "Column31"
         '
         'Column32
         '
-        Me.Column32.HeaderText = "Column32"
+        Me.Column32.HeaderText = ""
         Me.Column32.Name = "Column32"
         '
         'Column33
         '
-        Me.Column33.HeaderText = "Column33"
+        Me.Column33.HeaderText = ""
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "Column34"
+        Me.Column34.HeaderText = ""
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "Column35"
+        Me.Column35.HeaderText = ""
         Me.Column35.Name = "Column35"
         '
         'Label37
@@ -492,7 +492,7 @@ Partial Class Form19
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 16
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label38
         '
@@ -500,7 +500,7 @@ Partial Class Form19
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 17
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label39
         '
@@ -508,7 +508,7 @@ Partial Class Form19
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 18
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -524,7 +524,7 @@ Partial Class Form19
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 20
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label42
         '
@@ -548,7 +548,7 @@ Partial Class Form19
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 23
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'Label29
         '
@@ -556,7 +556,7 @@ Partial Class Form19
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 24
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label30
         '
@@ -564,7 +564,7 @@ Partial Class Form19
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 25
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Label31
         '
@@ -572,7 +572,7 @@ Partial Class Form19
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 26
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Label32
         '
@@ -588,7 +588,7 @@ Partial Class Form19
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 28
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label34
         '
@@ -612,7 +612,7 @@ Partial Class Form19
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 31
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label28
         '
@@ -620,7 +620,7 @@ Partial Class Form19
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 32
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Label26
         '
@@ -628,7 +628,7 @@ Partial Class Form19
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 33
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label11
         '
@@ -652,7 +652,7 @@ Partial Class Form19
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 36
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label14
         '
@@ -668,7 +668,7 @@ Partial Class Form19
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 38
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label17
         '
@@ -676,7 +676,7 @@ Partial Class Form19
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 39
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'Label19
         '
@@ -692,7 +692,7 @@ Partial Class Form19
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 41
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label22
         '
@@ -700,7 +700,7 @@ Partial Class Form19
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 42
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Panel4
         '
@@ -717,7 +717,7 @@ Partial Class Form19
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 0
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "تفصيلي"
         Me.RadioButton4.Checked = True
         '
         'RadioButton5
@@ -726,7 +726,7 @@ Partial Class Form19
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 1
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "مستخلص"
         '
         'RadioButton6
         '
@@ -734,7 +734,7 @@ Partial Class Form19
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 44
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         Me.RadioButton6.Checked = True
         '
         'RadioButton7
@@ -743,7 +743,7 @@ Partial Class Form19
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 45
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'CheckBox3
         '
@@ -751,7 +751,7 @@ Partial Class Form19
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 46
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = ""
         '
         'TextBox2
         '
@@ -778,32 +778,32 @@ Partial Class Form19
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "إظهار المستند"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'DateTimePicker2
         '
@@ -840,7 +840,7 @@ Partial Class Form19
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 54
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "بحث"
         '
         'Label8
         '
@@ -848,7 +848,7 @@ Partial Class Form19
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 55
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Panel5
         '
@@ -866,7 +866,7 @@ Partial Class Form19
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'RadioButton2
         '
@@ -874,7 +874,7 @@ Partial Class Form19
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'RadioButton3
         '
@@ -882,7 +882,7 @@ Partial Class Form19
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = ""
         '
         'Process1
         '

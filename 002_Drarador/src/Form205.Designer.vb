@@ -240,7 +240,7 @@ Partial Class Form205
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 2
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label34
         '
@@ -248,7 +248,7 @@ Partial Class Form205
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 3
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'Label33
         '
@@ -256,7 +256,7 @@ Partial Class Form205
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 4
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label27
         '
@@ -296,7 +296,7 @@ Partial Class Form205
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 9
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label12
         '
@@ -304,7 +304,7 @@ Partial Class Form205
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 10
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Label14
         '
@@ -344,7 +344,7 @@ Partial Class Form205
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 15
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label22
         '
@@ -376,7 +376,7 @@ Partial Class Form205
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 19
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'Label26
         '
@@ -408,7 +408,7 @@ Partial Class Form205
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 23
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Label32
         '
@@ -440,7 +440,7 @@ Partial Class Form205
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 27
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label39
         '
@@ -470,7 +470,7 @@ Partial Class Form205
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 31
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = "حسب المندوب"
         '
         'RadioButton9
         '
@@ -478,7 +478,7 @@ Partial Class Form205
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 32
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = "حسب الزبون"
         '
         'ProgressBar1
         '
@@ -493,7 +493,7 @@ Partial Class Form205
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = "تحديث كلفة المواد"
         '
         'Label40
         '
@@ -501,7 +501,7 @@ Partial Class Form205
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 35
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إخفاء القائمة"
         '
         'Label41
         '
@@ -509,7 +509,7 @@ Partial Class Form205
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 36
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label42
         '
@@ -517,7 +517,7 @@ Partial Class Form205
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 37
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'CheckBox5
         '
@@ -525,7 +525,7 @@ Partial Class Form205
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 38
-        Me.CheckBox5.Text = "CheckBox5"
+        Me.CheckBox5.Text = ""
         '
         'CheckBox4
         '
@@ -533,7 +533,7 @@ Partial Class Form205
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 39
-        Me.CheckBox4.Text = "CheckBox4"
+        Me.CheckBox4.Text = "إظهار الحساب"
         '
         'CheckBox3
         '
@@ -541,7 +541,7 @@ Partial Class Form205
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 40
-        Me.CheckBox3.Text = "CheckBox3"
+        Me.CheckBox3.Text = "إظهار المستودع"
         '
         'CheckBox2
         '
@@ -549,7 +549,7 @@ Partial Class Form205
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 41
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = "إظهار الفرع"
         '
         'ContextMenuStrip1
         '
@@ -565,7 +565,7 @@ Partial Class Form205
         'ToolStripMenuItem20
         '
         Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Text = "ToolStripMenuItem20"
+        Me.ToolStripMenuItem20.Text = "حركة المادة"
         '
         'ToolStripSeparator2
         '
@@ -578,7 +578,7 @@ Partial Class Form205
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 42
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "اليوم التالي"
         '
         'Button4
         '
@@ -586,7 +586,7 @@ Partial Class Form205
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 43
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "اليوم"
         '
         'Button2
         '
@@ -594,7 +594,7 @@ Partial Class Form205
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 44
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "اليوم السابق"
         '
         'Button1
         '
@@ -602,7 +602,7 @@ Partial Class Form205
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 45
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "بداية السنة"
         '
         'Label43
         '
@@ -626,7 +626,7 @@ Partial Class Form205
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 48
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label46
         '
@@ -642,7 +642,7 @@ Partial Class Form205
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 50
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label48
         '
@@ -650,7 +650,7 @@ Partial Class Form205
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 51
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Label49
         '
@@ -658,7 +658,7 @@ Partial Class Form205
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 52
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label50
         '
@@ -666,7 +666,7 @@ Partial Class Form205
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 53
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -696,7 +696,7 @@ Partial Class Form205
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 57
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -704,7 +704,7 @@ Partial Class Form205
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 58
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'Label13
         '
@@ -712,7 +712,7 @@ Partial Class Form205
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 59
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'DateTimePicker2
         '
@@ -734,7 +734,7 @@ Partial Class Form205
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 62
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label4
         '
@@ -742,7 +742,7 @@ Partial Class Form205
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 63
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'DataGridView1
         '
@@ -756,217 +756,217 @@ Partial Class Form205
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.HeaderText = ""
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "التاريخ"
         Me.Column1.Name = "Column1"
         '
         'Column21
         '
-        Me.Column21.HeaderText = "Column21"
+        Me.Column21.HeaderText = "التاريخ"
         Me.Column21.Name = "Column21"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = "النوع"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = "الوحدة"
         Me.Column8.Name = "Column8"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "Column20"
+        Me.Column20.HeaderText = ""
         Me.Column20.Name = "Column20"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "Column17"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "Column16"
+        Me.Column16.HeaderText = "الفرع"
         Me.Column16.Name = "Column16"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "Column18"
+        Me.Column18.HeaderText = "المستودع"
         Me.Column18.Name = "Column18"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = "الحساب"
         Me.Column6.Name = "Column6"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "Column19"
+        Me.Column19.HeaderText = "البيان"
         Me.Column19.Name = "Column19"
         '
         'Column22
         '
-        Me.Column22.HeaderText = "Column22"
+        Me.Column22.HeaderText = ""
         Me.Column22.Name = "Column22"
         '
         'ToolStrip1
@@ -980,22 +980,22 @@ Partial Class Form205
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "عرض"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = ""
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'Label1
         '
@@ -1003,7 +1003,7 @@ Partial Class Form205
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 66
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'TextBox1
         '
@@ -1018,7 +1018,7 @@ Partial Class Form205
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 68
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'Label5
         '
@@ -1026,7 +1026,7 @@ Partial Class Form205
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 69
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label7
         '
@@ -1034,7 +1034,7 @@ Partial Class Form205
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 70
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "المواد"
         '
         'TextBox3
         '
@@ -1049,7 +1049,7 @@ Partial Class Form205
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 72
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "المواد"
         '
         'ListBox1
         '
@@ -1072,12 +1072,12 @@ Partial Class Form205
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'PictureBox1
@@ -1093,7 +1093,7 @@ Partial Class Form205
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 76
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = "كل المبيعات"
         '
         'ComboBox1
         '
@@ -1108,7 +1108,7 @@ Partial Class Form205
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 78
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "حسب المستودع"
         '
         'RadioButton5
         '
@@ -1116,7 +1116,7 @@ Partial Class Form205
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 79
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = "حسب الفرع"
         '
         'ComboBox3
         '
@@ -1138,7 +1138,7 @@ Partial Class Form205
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 82
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = "حسب الحساب"
         '
         'Label19
         '
@@ -1146,7 +1146,7 @@ Partial Class Form205
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 83
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "عرض الحسابات"
         '
         'TextBox4
         '
@@ -1169,7 +1169,7 @@ Partial Class Form205
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 86
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'CheckBox8
         '
@@ -1177,7 +1177,7 @@ Partial Class Form205
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 87
-        Me.CheckBox8.Text = "CheckBox8"
+        Me.CheckBox8.Text = ""
         '
         'ComboBox5
         '
@@ -1192,7 +1192,7 @@ Partial Class Form205
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 89
-        Me.CheckBox6.Text = "CheckBox6"
+        Me.CheckBox6.Text = "إظهار التاريخ"
         '
         'Panel2
         '
@@ -1210,7 +1210,7 @@ Partial Class Form205
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'RadioButton2
         '
@@ -1218,7 +1218,7 @@ Partial Class Form205
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'RadioButton3
         '
@@ -1226,7 +1226,7 @@ Partial Class Form205
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = ""
         '
         'Process1
         '
