@@ -188,7 +188,7 @@ Partial Class Form128
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 2
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'PictureBox5
         '
@@ -203,7 +203,7 @@ Partial Class Form128
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 4
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label16
         '
@@ -211,7 +211,7 @@ Partial Class Form128
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 5
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'PictureBox4
         '
@@ -226,7 +226,7 @@ Partial Class Form128
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 7
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label14
         '
@@ -234,7 +234,7 @@ Partial Class Form128
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 8
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'PictureBox3
         '
@@ -249,7 +249,7 @@ Partial Class Form128
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 10
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label12
         '
@@ -257,7 +257,7 @@ Partial Class Form128
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 11
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'PictureBox2
         '
@@ -272,7 +272,7 @@ Partial Class Form128
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 13
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label9
         '
@@ -280,7 +280,7 @@ Partial Class Form128
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 14
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'PictureBox11
         '
@@ -302,7 +302,7 @@ Partial Class Form128
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 17
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label126
         '
@@ -310,7 +310,7 @@ Partial Class Form128
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 18
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = ""
         '
         'Label4
         '
@@ -318,7 +318,7 @@ Partial Class Form128
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 19
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'ButtonX1
         '
@@ -326,7 +326,7 @@ Partial Class Form128
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 20
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = ""
         '
         'TextBox21
         '
@@ -341,7 +341,7 @@ Partial Class Form128
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 22
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'TextBox20
         '
@@ -356,7 +356,7 @@ Partial Class Form128
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 24
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'TextBox19
         '
@@ -371,7 +371,7 @@ Partial Class Form128
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 26
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'TextBox22
         '
@@ -386,7 +386,7 @@ Partial Class Form128
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 28
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'RadioButton2
         '
@@ -394,7 +394,7 @@ Partial Class Form128
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 29
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'Panel2
         '
@@ -416,7 +416,7 @@ Partial Class Form128
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 32
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label57
         '
@@ -424,7 +424,7 @@ Partial Class Form128
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 33
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -432,7 +432,7 @@ Partial Class Form128
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 34
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'TextBox25
         '
@@ -454,7 +454,7 @@ Partial Class Form128
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 37
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'Label61
         '
@@ -462,7 +462,7 @@ Partial Class Form128
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 38
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label51
         '
@@ -470,7 +470,7 @@ Partial Class Form128
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 39
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label66
         '
@@ -478,7 +478,7 @@ Partial Class Form128
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 40
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label62
         '
@@ -486,7 +486,7 @@ Partial Class Form128
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 41
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label65
         '
@@ -494,7 +494,7 @@ Partial Class Form128
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 42
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label17
         '
@@ -502,7 +502,7 @@ Partial Class Form128
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 43
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'Label63
         '
@@ -510,7 +510,7 @@ Partial Class Form128
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 44
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'Label64
         '
@@ -518,7 +518,7 @@ Partial Class Form128
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 45
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label18
         '
@@ -526,7 +526,7 @@ Partial Class Form128
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 46
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label52
         '
@@ -534,7 +534,7 @@ Partial Class Form128
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 47
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label59
         '
@@ -542,7 +542,7 @@ Partial Class Form128
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 48
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'Label68
         '
@@ -550,7 +550,7 @@ Partial Class Form128
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 49
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = ""
         '
         'Label67
         '
@@ -558,7 +558,7 @@ Partial Class Form128
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 50
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'DataGridView1
         '
@@ -572,37 +572,37 @@ Partial Class Form128
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DateTimePicker4
@@ -618,7 +618,7 @@ Partial Class Form128
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 53
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'DateTimePicker2
         '
@@ -633,7 +633,7 @@ Partial Class Form128
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 55
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'DateTimePicker3
         '
@@ -648,7 +648,7 @@ Partial Class Form128
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 57
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'Label71
         '
@@ -656,7 +656,7 @@ Partial Class Form128
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 58
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         '
         'Label55
         '
@@ -664,7 +664,7 @@ Partial Class Form128
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 59
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox3
         '
@@ -679,7 +679,7 @@ Partial Class Form128
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 61
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = ""
         '
         'ToolStrip1
         '
@@ -692,22 +692,22 @@ Partial Class Form128
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'TextBox83
         '
@@ -806,77 +806,77 @@ Partial Class Form128
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'TabControl1
@@ -905,7 +905,7 @@ Partial Class Form128
         '
         Me.TabItem5.AttachedControl = Me.TabControlPanel2
         Me.TabItem5.Name = "TabItem5"
-        Me.TabItem5.Text = "TabItem5"
+        Me.TabItem5.Text = ""
         '
         'TabControlPanel4
         '
@@ -919,7 +919,7 @@ Partial Class Form128
         '
         Me.TabItem6.AttachedControl = Me.TabControlPanel4
         Me.TabItem6.Name = "TabItem6"
-        Me.TabItem6.Text = "TabItem6"
+        Me.TabItem6.Text = ""
         '
         'TabControlPanel5
         '
@@ -933,7 +933,7 @@ Partial Class Form128
         '
         Me.TabItem7.AttachedControl = Me.TabControlPanel5
         Me.TabItem7.Name = "TabItem7"
-        Me.TabItem7.Text = "TabItem7"
+        Me.TabItem7.Text = ""
         '
         'Form128
         '

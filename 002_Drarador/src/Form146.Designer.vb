@@ -124,22 +124,22 @@
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = ""
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStrip2
         '
@@ -152,17 +152,17 @@
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripTextBox1
         '
@@ -172,42 +172,42 @@
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = "ToolStripLabel7"
+        Me.ToolStripLabel7.Text = ""
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = ""
         '
         'ToolStripComboBox2
         '
@@ -226,47 +226,47 @@
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.HeaderText = ""
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
@@ -276,52 +276,52 @@
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = "رمز المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = "اسم المادة"
         Me.Column2.Name = "Column2"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "Column15"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = "الكمية"
         Me.Column3.Name = "Column3"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = "الوحدة"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "Column8"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "Column9"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Label6
@@ -330,7 +330,7 @@
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 3
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'Label2
         '
@@ -338,7 +338,7 @@
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 4
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'ComboBox19
         '
@@ -353,7 +353,7 @@
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 6
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox1
         '
@@ -368,7 +368,7 @@
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 8
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'TextBox3
         '
@@ -383,7 +383,7 @@
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 10
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label5
         '
@@ -391,7 +391,7 @@
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 11
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label7
         '
@@ -415,7 +415,7 @@
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 14
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label11
         '
@@ -423,7 +423,7 @@
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 15
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label12
         '
@@ -439,7 +439,7 @@
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 17
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label14
         '
@@ -455,7 +455,7 @@
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 19
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'DateTimePicker2
         '
@@ -477,7 +477,7 @@
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 22
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label17
         '
@@ -493,7 +493,7 @@
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 24
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label19
         '
@@ -509,7 +509,7 @@
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 26
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label21
         '
@@ -525,7 +525,7 @@
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 28
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label1
         '
@@ -549,7 +549,7 @@
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 31
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'ComboBox2
         '
@@ -564,7 +564,7 @@
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 33
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'ComboBox3
         '
@@ -579,7 +579,7 @@
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 35
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label28
         '
@@ -587,7 +587,7 @@
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 36
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Label48
         '
@@ -603,7 +603,7 @@
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 38
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label217
         '
@@ -611,7 +611,7 @@
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 39
-        Me.Label217.Text = "Label217"
+        Me.Label217.Text = ""
         '
         'Label216
         '
@@ -634,7 +634,7 @@
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 42
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Label32
         '
@@ -642,7 +642,7 @@
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 43
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'TextBox4
         '
@@ -672,7 +672,7 @@
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 47
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Label33
         '
@@ -696,7 +696,7 @@
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 50
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label36
         '
@@ -712,7 +712,7 @@
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 52
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label38
         '
@@ -743,7 +743,7 @@
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 56
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'GroupBox23
         '
@@ -751,7 +751,7 @@
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox23.TabIndex = 57
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -760,7 +760,7 @@
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 58
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = ""
         '
         'Button51
         '
@@ -768,7 +768,7 @@
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 59
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -776,7 +776,7 @@
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 60
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -784,7 +784,7 @@
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 61
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -792,7 +792,7 @@
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 62
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -800,7 +800,7 @@
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 63
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'Form146
         '

@@ -161,7 +161,7 @@ Partial Class Form213
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 3
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'TextBox4
         '
@@ -176,7 +176,7 @@ Partial Class Form213
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 5
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label23
         '
@@ -184,7 +184,7 @@ Partial Class Form213
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 6
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'DateTimePicker1
         '
@@ -206,7 +206,7 @@ Partial Class Form213
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 9
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label25
         '
@@ -214,7 +214,7 @@ Partial Class Form213
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 10
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'ListView1
         '
@@ -229,12 +229,12 @@ Partial Class Form213
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'ListView2
@@ -250,32 +250,32 @@ Partial Class Form213
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = "ColumnHeader8"
+        Me.ColumnHeader8.Text = ""
         Me.ColumnHeader8.Width = 100
         '
         'Label38
@@ -300,7 +300,7 @@ Partial Class Form213
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 15
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label35
         '
@@ -324,7 +324,7 @@ Partial Class Form213
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 18
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Label51
         '
@@ -332,7 +332,7 @@ Partial Class Form213
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 19
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label26
         '
@@ -340,7 +340,7 @@ Partial Class Form213
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 20
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label53
         '
@@ -348,7 +348,7 @@ Partial Class Form213
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 21
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'ComboBox5
         '
@@ -364,7 +364,7 @@ Partial Class Form213
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 23
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'Label55
         '
@@ -372,7 +372,7 @@ Partial Class Form213
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 24
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'ComboBox6
         '
@@ -404,7 +404,7 @@ Partial Class Form213
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 28
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'PanelEx1
         '
@@ -549,7 +549,7 @@ Partial Class Form213
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 14
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'TextBox14
         '
@@ -609,7 +609,7 @@ Partial Class Form213
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 34
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Panel1
         '
@@ -624,7 +624,7 @@ Partial Class Form213
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 36
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox1
         '
@@ -647,7 +647,7 @@ Partial Class Form213
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 39
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label66
         '
@@ -655,7 +655,7 @@ Partial Class Form213
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 40
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label64
         '
@@ -663,7 +663,7 @@ Partial Class Form213
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 41
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label63
         '
@@ -671,7 +671,7 @@ Partial Class Form213
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 42
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'TextBox5
         '
@@ -686,7 +686,7 @@ Partial Class Form213
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox7.TabIndex = 44
-        Me.CheckBox7.Text = "CheckBox7"
+        Me.CheckBox7.Text = ""
         '
         'DateTimePicker2
         '
@@ -707,27 +707,27 @@ Partial Class Form213
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'DataGridView1
@@ -742,52 +742,52 @@ Partial Class Form213
         '
         'Column10
         '
-        Me.Column10.HeaderText = "Column10"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "Column11"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "Column14"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'TextBox2
@@ -808,12 +808,12 @@ Partial Class Form213
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripTextBox1
         '
@@ -823,12 +823,12 @@ Partial Class Form213
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStrip2
         '
@@ -841,37 +841,37 @@ Partial Class Form213
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = ""
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "إغلاق"
         '
         'Form213
         '

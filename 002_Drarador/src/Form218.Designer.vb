@@ -145,7 +145,7 @@
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(952, 415)
         Me.GroupBox1.TabIndex = 0
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         '
         'TextBox14
         '
@@ -174,7 +174,7 @@
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 3
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label23
         '
@@ -182,7 +182,7 @@
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 4
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'DateTimePicker1
         '
@@ -204,7 +204,7 @@
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 7
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'DataGridView1
         '
@@ -218,37 +218,37 @@
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "Column12"
+        Me.Column12.HeaderText = ""
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "Column13"
+        Me.Column13.HeaderText = ""
         Me.Column13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'ComboBox2
@@ -264,7 +264,7 @@
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 10
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'ComboBox1
         '
@@ -279,7 +279,7 @@
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 12
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label22
         '
@@ -295,7 +295,7 @@
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 14
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'TextBox10
         '
@@ -310,7 +310,7 @@
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 16
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'TextBox9
         '
@@ -325,7 +325,7 @@
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 18
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'TextBox8
         '
@@ -340,7 +340,7 @@
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 20
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label14
         '
@@ -348,7 +348,7 @@
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 21
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'ComboBox6
         '
@@ -363,7 +363,7 @@
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 23
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'ComboBox5
         '
@@ -378,7 +378,7 @@
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 25
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Label11
         '
@@ -386,7 +386,7 @@
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 26
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label9
         '
@@ -394,7 +394,7 @@
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 27
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Label8
         '
@@ -402,7 +402,7 @@
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 28
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'TextBox5
         '
@@ -417,7 +417,7 @@
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 30
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Label6
         '
@@ -425,7 +425,7 @@
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 31
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox3
         '
@@ -447,7 +447,7 @@
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 34
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label4
         '
@@ -455,7 +455,7 @@
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 35
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'TextBox1
         '
@@ -470,7 +470,7 @@
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 37
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'Label27
         '
@@ -478,7 +478,7 @@
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 38
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "عرض الحسابات"
         '
         'Label21
         '
@@ -486,7 +486,7 @@
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 39
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Button4
         '
@@ -494,7 +494,7 @@
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 1
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = ""
         '
         'Button3
         '
@@ -502,7 +502,7 @@
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 2
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = ""
         '
         'ListBox3
         '
@@ -517,7 +517,7 @@
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 4
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label31
         '
@@ -533,7 +533,7 @@
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 6
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label30
         '
@@ -541,7 +541,7 @@
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 7
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'TextBox15
         '
@@ -556,7 +556,7 @@
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 9
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label28
         '
@@ -564,7 +564,7 @@
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 10
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'TextBox13
         '
@@ -586,7 +586,7 @@
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 13
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'Label26
         '
@@ -594,7 +594,7 @@
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 14
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'ComboBox9
         '
@@ -609,7 +609,7 @@
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 16
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label19
         '
@@ -617,7 +617,7 @@
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 17
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'ComboBox8
         '
@@ -665,22 +665,22 @@
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ListBox2
         '
@@ -708,17 +708,17 @@
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripTextBox1
         '
@@ -728,27 +728,27 @@
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'Form218
         '

@@ -256,7 +256,7 @@ Partial Class Form233
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "Column11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         Me.DataGridViewTextBoxColumn11.Name = "Column11"
         '
         'DataGridViewTextBoxColumn12

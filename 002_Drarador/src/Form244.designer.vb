@@ -108,17 +108,17 @@ Partial Class Form244
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = ""
         '
         'ComboBox3
         '
@@ -140,7 +140,7 @@ Partial Class Form244
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 3
-        Me.Label122.Text = "Label122"
+        Me.Label122.Text = ""
         '
         'Label123
         '
@@ -148,7 +148,7 @@ Partial Class Form244
         Me.Label123.Name = "Label123"
         Me.Label123.Size = New System.Drawing.Size(120, 20)
         Me.Label123.TabIndex = 4
-        Me.Label123.Text = "Label123"
+        Me.Label123.Text = ""
         '
         'Label124
         '
@@ -156,7 +156,7 @@ Partial Class Form244
         Me.Label124.Name = "Label124"
         Me.Label124.Size = New System.Drawing.Size(120, 20)
         Me.Label124.TabIndex = 5
-        Me.Label124.Text = "Label124"
+        Me.Label124.Text = ""
         '
         'Label125
         '
@@ -164,7 +164,7 @@ Partial Class Form244
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 6
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = ""
         '
         'Label126
         '
@@ -172,7 +172,7 @@ Partial Class Form244
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 7
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = ""
         '
         'Label127
         '
@@ -180,7 +180,7 @@ Partial Class Form244
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
         Me.Label127.TabIndex = 8
-        Me.Label127.Text = "Label127"
+        Me.Label127.Text = ""
         '
         'Label128
         '
@@ -188,7 +188,7 @@ Partial Class Form244
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New System.Drawing.Size(120, 20)
         Me.Label128.TabIndex = 9
-        Me.Label128.Text = "Label128"
+        Me.Label128.Text = ""
         '
         'Label129
         '
@@ -196,7 +196,7 @@ Partial Class Form244
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New System.Drawing.Size(120, 20)
         Me.Label129.TabIndex = 10
-        Me.Label129.Text = "Label129"
+        Me.Label129.Text = ""
         '
         'Label130
         '
@@ -204,7 +204,7 @@ Partial Class Form244
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New System.Drawing.Size(120, 20)
         Me.Label130.TabIndex = 11
-        Me.Label130.Text = "Label130"
+        Me.Label130.Text = ""
         '
         'Label131
         '
@@ -212,7 +212,7 @@ Partial Class Form244
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
         Me.Label131.TabIndex = 12
-        Me.Label131.Text = "Label131"
+        Me.Label131.Text = ""
         '
         'Label132
         '
@@ -220,7 +220,7 @@ Partial Class Form244
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New System.Drawing.Size(120, 20)
         Me.Label132.TabIndex = 13
-        Me.Label132.Text = "Label132"
+        Me.Label132.Text = ""
         '
         'Label133
         '
@@ -228,7 +228,7 @@ Partial Class Form244
         Me.Label133.Name = "Label133"
         Me.Label133.Size = New System.Drawing.Size(120, 20)
         Me.Label133.TabIndex = 14
-        Me.Label133.Text = "Label133"
+        Me.Label133.Text = ""
         '
         'Label134
         '
@@ -236,7 +236,7 @@ Partial Class Form244
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
         Me.Label134.TabIndex = 15
-        Me.Label134.Text = "Label134"
+        Me.Label134.Text = ""
         '
         'Label135
         '
@@ -244,7 +244,7 @@ Partial Class Form244
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
         Me.Label135.TabIndex = 16
-        Me.Label135.Text = "Label135"
+        Me.Label135.Text = ""
         '
         'Label136
         '
@@ -252,7 +252,7 @@ Partial Class Form244
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
         Me.Label136.TabIndex = 17
-        Me.Label136.Text = "Label136"
+        Me.Label136.Text = ""
         '
         'Label86
         '
@@ -260,7 +260,7 @@ Partial Class Form244
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 18
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Label99
         '
@@ -268,7 +268,7 @@ Partial Class Form244
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
         Me.Label99.TabIndex = 19
-        Me.Label99.Text = "Label99"
+        Me.Label99.Text = ""
         '
         'Label100
         '
@@ -276,7 +276,7 @@ Partial Class Form244
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
         Me.Label100.TabIndex = 20
-        Me.Label100.Text = "Label100"
+        Me.Label100.Text = ""
         '
         'Label101
         '
@@ -284,7 +284,7 @@ Partial Class Form244
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 21
-        Me.Label101.Text = "Label101"
+        Me.Label101.Text = ""
         '
         'Label102
         '
@@ -292,7 +292,7 @@ Partial Class Form244
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(120, 20)
         Me.Label102.TabIndex = 22
-        Me.Label102.Text = "Label102"
+        Me.Label102.Text = ""
         '
         'Label103
         '
@@ -300,7 +300,7 @@ Partial Class Form244
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 23
-        Me.Label103.Text = "Label103"
+        Me.Label103.Text = ""
         '
         'Label104
         '
@@ -308,7 +308,7 @@ Partial Class Form244
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 24
-        Me.Label104.Text = "Label104"
+        Me.Label104.Text = ""
         '
         'Label105
         '
@@ -316,7 +316,7 @@ Partial Class Form244
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
         Me.Label105.TabIndex = 25
-        Me.Label105.Text = "Label105"
+        Me.Label105.Text = ""
         '
         'Label106
         '
@@ -324,7 +324,7 @@ Partial Class Form244
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 26
-        Me.Label106.Text = "Label106"
+        Me.Label106.Text = ""
         '
         'Label107
         '
@@ -332,7 +332,7 @@ Partial Class Form244
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 27
-        Me.Label107.Text = "Label107"
+        Me.Label107.Text = ""
         '
         'Label108
         '
@@ -340,7 +340,7 @@ Partial Class Form244
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(120, 20)
         Me.Label108.TabIndex = 28
-        Me.Label108.Text = "Label108"
+        Me.Label108.Text = ""
         '
         'Label109
         '
@@ -348,7 +348,7 @@ Partial Class Form244
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
         Me.Label109.TabIndex = 29
-        Me.Label109.Text = "Label109"
+        Me.Label109.Text = ""
         '
         'Label110
         '
@@ -356,7 +356,7 @@ Partial Class Form244
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
         Me.Label110.TabIndex = 30
-        Me.Label110.Text = "Label110"
+        Me.Label110.Text = ""
         '
         'Label111
         '
@@ -364,7 +364,7 @@ Partial Class Form244
         Me.Label111.Name = "Label111"
         Me.Label111.Size = New System.Drawing.Size(120, 20)
         Me.Label111.TabIndex = 31
-        Me.Label111.Text = "Label111"
+        Me.Label111.Text = ""
         '
         'Label112
         '
@@ -372,7 +372,7 @@ Partial Class Form244
         Me.Label112.Name = "Label112"
         Me.Label112.Size = New System.Drawing.Size(120, 20)
         Me.Label112.TabIndex = 32
-        Me.Label112.Text = "Label112"
+        Me.Label112.Text = ""
         '
         'Label113
         '
@@ -380,7 +380,7 @@ Partial Class Form244
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(120, 20)
         Me.Label113.TabIndex = 33
-        Me.Label113.Text = "Label113"
+        Me.Label113.Text = ""
         '
         'Label114
         '
@@ -388,7 +388,7 @@ Partial Class Form244
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(120, 20)
         Me.Label114.TabIndex = 34
-        Me.Label114.Text = "Label114"
+        Me.Label114.Text = ""
         '
         'Label115
         '
@@ -396,7 +396,7 @@ Partial Class Form244
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
         Me.Label115.TabIndex = 35
-        Me.Label115.Text = "Label115"
+        Me.Label115.Text = ""
         '
         'Label157
         '
@@ -404,7 +404,7 @@ Partial Class Form244
         Me.Label157.Name = "Label157"
         Me.Label157.Size = New System.Drawing.Size(120, 20)
         Me.Label157.TabIndex = 36
-        Me.Label157.Text = "Label157"
+        Me.Label157.Text = ""
         '
         'Label172
         '
@@ -412,7 +412,7 @@ Partial Class Form244
         Me.Label172.Name = "Label172"
         Me.Label172.Size = New System.Drawing.Size(120, 20)
         Me.Label172.TabIndex = 37
-        Me.Label172.Text = "Label172"
+        Me.Label172.Text = ""
         '
         'Label171
         '
@@ -420,7 +420,7 @@ Partial Class Form244
         Me.Label171.Name = "Label171"
         Me.Label171.Size = New System.Drawing.Size(120, 20)
         Me.Label171.TabIndex = 38
-        Me.Label171.Text = "Label171"
+        Me.Label171.Text = ""
         '
         'Label170
         '
@@ -428,7 +428,7 @@ Partial Class Form244
         Me.Label170.Name = "Label170"
         Me.Label170.Size = New System.Drawing.Size(120, 20)
         Me.Label170.TabIndex = 39
-        Me.Label170.Text = "Label170"
+        Me.Label170.Text = ""
         '
         'Label169
         '
@@ -436,7 +436,7 @@ Partial Class Form244
         Me.Label169.Name = "Label169"
         Me.Label169.Size = New System.Drawing.Size(120, 20)
         Me.Label169.TabIndex = 40
-        Me.Label169.Text = "Label169"
+        Me.Label169.Text = ""
         '
         'Label168
         '
@@ -444,7 +444,7 @@ Partial Class Form244
         Me.Label168.Name = "Label168"
         Me.Label168.Size = New System.Drawing.Size(120, 20)
         Me.Label168.TabIndex = 41
-        Me.Label168.Text = "Label168"
+        Me.Label168.Text = ""
         '
         'Label162
         '
@@ -452,7 +452,7 @@ Partial Class Form244
         Me.Label162.Name = "Label162"
         Me.Label162.Size = New System.Drawing.Size(120, 20)
         Me.Label162.TabIndex = 42
-        Me.Label162.Text = "Label162"
+        Me.Label162.Text = ""
         '
         'Label161
         '
@@ -460,7 +460,7 @@ Partial Class Form244
         Me.Label161.Name = "Label161"
         Me.Label161.Size = New System.Drawing.Size(120, 20)
         Me.Label161.TabIndex = 43
-        Me.Label161.Text = "Label161"
+        Me.Label161.Text = ""
         '
         'Label160
         '
@@ -468,7 +468,7 @@ Partial Class Form244
         Me.Label160.Name = "Label160"
         Me.Label160.Size = New System.Drawing.Size(120, 20)
         Me.Label160.TabIndex = 44
-        Me.Label160.Text = "Label160"
+        Me.Label160.Text = ""
         '
         'Label159
         '
@@ -476,7 +476,7 @@ Partial Class Form244
         Me.Label159.Name = "Label159"
         Me.Label159.Size = New System.Drawing.Size(120, 20)
         Me.Label159.TabIndex = 45
-        Me.Label159.Text = "Label159"
+        Me.Label159.Text = ""
         '
         'Label158
         '
@@ -484,7 +484,7 @@ Partial Class Form244
         Me.Label158.Name = "Label158"
         Me.Label158.Size = New System.Drawing.Size(120, 20)
         Me.Label158.TabIndex = 46
-        Me.Label158.Text = "Label158"
+        Me.Label158.Text = ""
         '
         'Label173
         '
@@ -492,7 +492,7 @@ Partial Class Form244
         Me.Label173.Name = "Label173"
         Me.Label173.Size = New System.Drawing.Size(120, 20)
         Me.Label173.TabIndex = 47
-        Me.Label173.Text = "Label173"
+        Me.Label173.Text = ""
         '
         'Label163
         '
@@ -500,7 +500,7 @@ Partial Class Form244
         Me.Label163.Name = "Label163"
         Me.Label163.Size = New System.Drawing.Size(120, 20)
         Me.Label163.TabIndex = 48
-        Me.Label163.Text = "Label163"
+        Me.Label163.Text = ""
         '
         'Label174
         '
@@ -508,7 +508,7 @@ Partial Class Form244
         Me.Label174.Name = "Label174"
         Me.Label174.Size = New System.Drawing.Size(120, 20)
         Me.Label174.TabIndex = 49
-        Me.Label174.Text = "Label174"
+        Me.Label174.Text = ""
         '
         'Label175
         '
@@ -516,7 +516,7 @@ Partial Class Form244
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New System.Drawing.Size(120, 20)
         Me.Label175.TabIndex = 50
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = ""
         '
         'Label164
         '
@@ -524,7 +524,7 @@ Partial Class Form244
         Me.Label164.Name = "Label164"
         Me.Label164.Size = New System.Drawing.Size(120, 20)
         Me.Label164.TabIndex = 51
-        Me.Label164.Text = "Label164"
+        Me.Label164.Text = ""
         '
         'Label176
         '
@@ -532,7 +532,7 @@ Partial Class Form244
         Me.Label176.Name = "Label176"
         Me.Label176.Size = New System.Drawing.Size(120, 20)
         Me.Label176.TabIndex = 52
-        Me.Label176.Text = "Label176"
+        Me.Label176.Text = ""
         '
         'Label177
         '
@@ -540,7 +540,7 @@ Partial Class Form244
         Me.Label177.Name = "Label177"
         Me.Label177.Size = New System.Drawing.Size(120, 20)
         Me.Label177.TabIndex = 53
-        Me.Label177.Text = "Label177"
+        Me.Label177.Text = ""
         '
         'Label165
         '
@@ -548,7 +548,7 @@ Partial Class Form244
         Me.Label165.Name = "Label165"
         Me.Label165.Size = New System.Drawing.Size(120, 20)
         Me.Label165.TabIndex = 54
-        Me.Label165.Text = "Label165"
+        Me.Label165.Text = ""
         '
         'Label166
         '
@@ -556,7 +556,7 @@ Partial Class Form244
         Me.Label166.Name = "Label166"
         Me.Label166.Size = New System.Drawing.Size(120, 20)
         Me.Label166.TabIndex = 55
-        Me.Label166.Text = "Label166"
+        Me.Label166.Text = ""
         '
         'Label167
         '
@@ -564,7 +564,7 @@ Partial Class Form244
         Me.Label167.Name = "Label167"
         Me.Label167.Size = New System.Drawing.Size(120, 20)
         Me.Label167.TabIndex = 56
-        Me.Label167.Text = "Label167"
+        Me.Label167.Text = ""
         '
         'Form244
         '

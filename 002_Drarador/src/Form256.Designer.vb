@@ -219,7 +219,7 @@ Partial Class Form256
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 0
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'DateTimePicker1
         '
@@ -241,7 +241,7 @@ Partial Class Form256
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 3
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'ToolStrip2
         '
@@ -254,17 +254,17 @@ Partial Class Form256
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "ToolStripLabel2"
+        Me.ToolStripLabel2.Text = ""
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripTextBox1
         '
@@ -274,27 +274,27 @@ Partial Class Form256
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = "ToolStripLabel4"
+        Me.ToolStripLabel4.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStrip1
         '
@@ -307,37 +307,37 @@ Partial Class Form256
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "ToolStripButton11"
+        Me.ToolStripButton11.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "ToolStripLabel6"
+        Me.ToolStripLabel6.Text = ""
         '
         'ToolStripComboBox2
         '
@@ -352,12 +352,12 @@ Partial Class Form256
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "ToolStripLabel8"
+        Me.ToolStripLabel8.Text = ""
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = "ToolStripLabel9"
+        Me.ToolStripLabel9.Text = ""
         '
         'DataGridView1
         '
@@ -371,72 +371,72 @@ Partial Class Form256
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.HeaderText = ""
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.HeaderText = ""
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Column1"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "Column2"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "Column3"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Column4"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "Column5"
+        Me.Column5.HeaderText = ""
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "Column6"
+        Me.Column6.HeaderText = ""
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "Column7"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         '
         'Label106
@@ -445,7 +445,7 @@ Partial Class Form256
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 7
-        Me.Label106.Text = "Label106"
+        Me.Label106.Text = ""
         '
         'Label26
         '
@@ -461,7 +461,7 @@ Partial Class Form256
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 9
-        Me.Label104.Text = "Label104"
+        Me.Label104.Text = ""
         '
         'Label25
         '
@@ -484,7 +484,7 @@ Partial Class Form256
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 12
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'ComboBox21
         '
@@ -513,7 +513,7 @@ Partial Class Form256
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 16
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'TextBox2
         '
@@ -528,7 +528,7 @@ Partial Class Form256
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 18
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label5
         '
@@ -536,7 +536,7 @@ Partial Class Form256
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 19
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label6
         '
@@ -544,7 +544,7 @@ Partial Class Form256
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 20
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'TextBox4
         '
@@ -577,7 +577,7 @@ Partial Class Form256
         '
         Me.TabItem1.AttachedControl = Me.TabControlPanel1
         Me.TabItem1.Name = "TabItem1"
-        Me.TabItem1.Text = "TabItem1"
+        Me.TabItem1.Text = ""
         '
         'TabControlPanel2
         '
@@ -591,7 +591,7 @@ Partial Class Form256
         '
         Me.TabItem2.AttachedControl = Me.TabControlPanel2
         Me.TabItem2.Name = "TabItem2"
-        Me.TabItem2.Text = "TabItem2"
+        Me.TabItem2.Text = ""
         '
         'Label18
         '
@@ -607,7 +607,7 @@ Partial Class Form256
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 24
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'TextBox8
         '
@@ -622,7 +622,7 @@ Partial Class Form256
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 26
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label90
         '
@@ -630,7 +630,7 @@ Partial Class Form256
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 27
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'ComboBox19
         '
@@ -653,7 +653,7 @@ Partial Class Form256
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 30
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label20
         '
@@ -661,7 +661,7 @@ Partial Class Form256
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 31
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Panel3
         '
@@ -683,7 +683,7 @@ Partial Class Form256
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 34
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label17
         '
@@ -691,7 +691,7 @@ Partial Class Form256
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 35
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'Label21
         '
@@ -699,7 +699,7 @@ Partial Class Form256
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 36
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label22
         '
@@ -707,7 +707,7 @@ Partial Class Form256
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 37
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label23
         '
@@ -715,7 +715,7 @@ Partial Class Form256
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 38
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'TextBox7
         '
@@ -736,27 +736,27 @@ Partial Class Form256
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ColumnHeader5"
+        Me.ColumnHeader5.Text = ""
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "ColumnHeader6"
+        Me.ColumnHeader6.Text = ""
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "ColumnHeader7"
+        Me.ColumnHeader7.Text = ""
         Me.ColumnHeader7.Width = 100
         '
         'ButtonX5
@@ -765,7 +765,7 @@ Partial Class Form256
         Me.ButtonX5.Name = "ButtonX5"
         Me.ButtonX5.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX5.TabIndex = 41
-        Me.ButtonX5.Text = "ButtonX5"
+        Me.ButtonX5.Text = ""
         '
         'ButtonX4
         '
@@ -773,7 +773,7 @@ Partial Class Form256
         Me.ButtonX4.Name = "ButtonX4"
         Me.ButtonX4.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX4.TabIndex = 42
-        Me.ButtonX4.Text = "ButtonX4"
+        Me.ButtonX4.Text = ""
         '
         'ButtonX3
         '
@@ -781,7 +781,7 @@ Partial Class Form256
         Me.ButtonX3.Name = "ButtonX3"
         Me.ButtonX3.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX3.TabIndex = 43
-        Me.ButtonX3.Text = "ButtonX3"
+        Me.ButtonX3.Text = ""
         '
         'ButtonX2
         '
@@ -789,7 +789,7 @@ Partial Class Form256
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 44
-        Me.ButtonX2.Text = "ButtonX2"
+        Me.ButtonX2.Text = ""
         '
         'ButtonX1
         '
@@ -797,7 +797,7 @@ Partial Class Form256
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 45
-        Me.ButtonX1.Text = "ButtonX1"
+        Me.ButtonX1.Text = ""
         '
         'Label29
         '
@@ -805,7 +805,7 @@ Partial Class Form256
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 46
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'TextBox9
         '
@@ -820,7 +820,7 @@ Partial Class Form256
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 48
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Label31
         '
@@ -828,7 +828,7 @@ Partial Class Form256
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 49
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Panel1
         '
@@ -850,7 +850,7 @@ Partial Class Form256
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 52
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'ButtonX9
         '
@@ -858,7 +858,7 @@ Partial Class Form256
         Me.ButtonX9.Name = "ButtonX9"
         Me.ButtonX9.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX9.TabIndex = 53
-        Me.ButtonX9.Text = "ButtonX9"
+        Me.ButtonX9.Text = ""
         '
         'ButtonX8
         '
@@ -866,7 +866,7 @@ Partial Class Form256
         Me.ButtonX8.Name = "ButtonX8"
         Me.ButtonX8.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX8.TabIndex = 54
-        Me.ButtonX8.Text = "ButtonX8"
+        Me.ButtonX8.Text = ""
         '
         'ButtonX7
         '
@@ -874,7 +874,7 @@ Partial Class Form256
         Me.ButtonX7.Name = "ButtonX7"
         Me.ButtonX7.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX7.TabIndex = 55
-        Me.ButtonX7.Text = "ButtonX7"
+        Me.ButtonX7.Text = ""
         '
         'ButtonX6
         '
@@ -882,7 +882,7 @@ Partial Class Form256
         Me.ButtonX6.Name = "ButtonX6"
         Me.ButtonX6.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX6.TabIndex = 56
-        Me.ButtonX6.Text = "ButtonX6"
+        Me.ButtonX6.Text = ""
         '
         'TextBox14
         '
@@ -969,7 +969,7 @@ Partial Class Form256
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 68
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'ComboBox4
         '
@@ -992,7 +992,7 @@ Partial Class Form256
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 71
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'ComboBox5
         '
@@ -1008,7 +1008,7 @@ Partial Class Form256
         Me.ButtonX10.Name = "ButtonX10"
         Me.ButtonX10.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX10.TabIndex = 73
-        Me.ButtonX10.Text = "ButtonX10"
+        Me.ButtonX10.Text = "إظهار المستند"
         '
         'Panel2
         '
@@ -1023,7 +1023,7 @@ Partial Class Form256
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 75
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'RadioButton1
         '
@@ -1031,7 +1031,7 @@ Partial Class Form256
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 76
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'Panel4
         '
@@ -1046,7 +1046,7 @@ Partial Class Form256
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 78
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label12
         '
@@ -1054,7 +1054,7 @@ Partial Class Form256
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 79
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'ButtonX11
         '
@@ -1062,7 +1062,7 @@ Partial Class Form256
         Me.ButtonX11.Name = "ButtonX11"
         Me.ButtonX11.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX11.TabIndex = 80
-        Me.ButtonX11.Text = "ButtonX11"
+        Me.ButtonX11.Text = "إظهار المستند"
         '
         'ComboBox6
         '
@@ -1078,7 +1078,7 @@ Partial Class Form256
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 82
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'TextBox6
         '
@@ -1093,7 +1093,7 @@ Partial Class Form256
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 84
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = ""
         '
         'Form256
         '
