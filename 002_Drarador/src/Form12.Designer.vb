@@ -323,7 +323,7 @@ Partial Class Form12
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 0
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = "إخفاء القائمة"
         '
         'TextBox15
         '
@@ -338,7 +338,7 @@ Partial Class Form12
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 2
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = "إخفاء القائمة"
         '
         'Button22
         '
@@ -346,7 +346,7 @@ Partial Class Form12
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 3
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إلغاء"
         '
         'Button23
         '
@@ -354,7 +354,7 @@ Partial Class Form12
         Me.Button23.Name = "Button23"
         Me.Button23.Size = New System.Drawing.Size(100, 26)
         Me.Button23.TabIndex = 4
-        Me.Button23.Text = "Button23"
+        Me.Button23.Text = "مسح"
         '
         'ContextMenu1
         '
@@ -363,17 +363,17 @@ Partial Class Form12
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = "مستهلك"
         '
         'MenuItem9
         '
         Me.MenuItem9.Index = 1
-        Me.MenuItem9.Text = "MenuItem9"
+        Me.MenuItem9.Text = "مفرق"
         '
         'MenuItem10
         '
         Me.MenuItem10.Index = 2
-        Me.MenuItem10.Text = "MenuItem10"
+        Me.MenuItem10.Text = "تصدير"
         '
         'ContextMenu2
         '
@@ -382,132 +382,132 @@ Partial Class Form12
         'MenuItem11
         '
         Me.MenuItem11.Index = 0
-        Me.MenuItem11.Text = "MenuItem11"
+        Me.MenuItem11.Text = "موزع"
         '
         'MenuItem12
         '
         Me.MenuItem12.Index = 1
-        Me.MenuItem12.Text = "MenuItem12"
+        Me.MenuItem12.Text = "1/2 جملة"
         '
         'MenuItem13
         '
         Me.MenuItem13.Index = 2
-        Me.MenuItem13.Text = "MenuItem13"
+        Me.MenuItem13.Text = "جملة"
         '
         'MenuItem14
         '
         Me.MenuItem14.Index = 3
-        Me.MenuItem14.Text = "MenuItem14"
+        Me.MenuItem14.Text = "-"
         '
         'MenuItem15
         '
         Me.MenuItem15.Index = 4
-        Me.MenuItem15.Text = "MenuItem15"
+        Me.MenuItem15.Text = "رصيد الكمية"
         '
         'MenuItem16
         '
         Me.MenuItem16.Index = 5
-        Me.MenuItem16.Text = "MenuItem16"
+        Me.MenuItem16.Text = "سعر آخر بيع"
         '
         'MenuItem17
         '
         Me.MenuItem17.Index = 6
-        Me.MenuItem17.Text = "MenuItem17"
+        Me.MenuItem17.Text = "السعر الوسطي"
         '
         'MenuItem18
         '
         Me.MenuItem18.Index = 7
-        Me.MenuItem18.Text = "MenuItem18"
+        Me.MenuItem18.Text = "سعر آخر شراء"
         '
         'MenuItem19
         '
         Me.MenuItem19.Index = 8
-        Me.MenuItem19.Text = "MenuItem19"
+        Me.MenuItem19.Text = "ربح المادة"
         '
         'MenuItem22
         '
         Me.MenuItem22.Index = 9
-        Me.MenuItem22.Text = "MenuItem22"
+        Me.MenuItem22.Text = "مستهلك"
         '
         'MenuItem23
         '
         Me.MenuItem23.Index = 10
-        Me.MenuItem23.Text = "MenuItem23"
+        Me.MenuItem23.Text = "جملة"
         '
         'MenuItem24
         '
         Me.MenuItem24.Index = 11
-        Me.MenuItem24.Text = "MenuItem24"
+        Me.MenuItem24.Text = "موزع"
         '
         'MenuItem25
         '
         Me.MenuItem25.Index = 12
-        Me.MenuItem25.Text = "MenuItem25"
+        Me.MenuItem25.Text = "-"
         '
         'MenuItem26
         '
         Me.MenuItem26.Index = 13
-        Me.MenuItem26.Text = "MenuItem26"
+        Me.MenuItem26.Text = "رصيد الكمية"
         '
         'MenuItem27
         '
         Me.MenuItem27.Index = 14
-        Me.MenuItem27.Text = "MenuItem27"
+        Me.MenuItem27.Text = "سعر آخر بيع"
         '
         'MenuItem28
         '
         Me.MenuItem28.Index = 15
-        Me.MenuItem28.Text = "MenuItem28"
+        Me.MenuItem28.Text = "السعر الوسطي"
         '
         'MenuItem29
         '
         Me.MenuItem29.Index = 16
-        Me.MenuItem29.Text = "MenuItem29"
+        Me.MenuItem29.Text = "سعر آخر شراء"
         '
         'MenuItem30
         '
         Me.MenuItem30.Index = 17
-        Me.MenuItem30.Text = "MenuItem30"
+        Me.MenuItem30.Text = "الربح"
         '
         'MenuItem31
         '
         Me.MenuItem31.Index = 18
-        Me.MenuItem31.Text = "MenuItem31"
+        Me.MenuItem31.Text = "إجمالي الربح"
         '
         'MenuItem21
         '
         Me.MenuItem21.Index = 19
-        Me.MenuItem21.Text = "MenuItem21"
+        Me.MenuItem21.Text = "-"
         '
         'MenuItem32
         '
         Me.MenuItem32.Index = 20
-        Me.MenuItem32.Text = "MenuItem32"
+        Me.MenuItem32.Text = "-"
         '
         'MenuItem33
         '
         Me.MenuItem33.Index = 21
-        Me.MenuItem33.Text = "MenuItem33"
+        Me.MenuItem33.Text = "-"
         '
         'MenuItem34
         '
         Me.MenuItem34.Index = 22
-        Me.MenuItem34.Text = "MenuItem34"
+        Me.MenuItem34.Text = "-"
         '
         'MenuItem35
         '
         Me.MenuItem35.Index = 23
-        Me.MenuItem35.Text = "MenuItem35"
+        Me.MenuItem35.Text = "المستودع"
         '
         'MenuItem36
         '
         Me.MenuItem36.Index = 24
-        Me.MenuItem36.Text = "MenuItem36"
+        Me.MenuItem36.Text = "إجمالي ربح المادة"
         '
         'MenuItem20
         '
         Me.MenuItem20.Index = 25
-        Me.MenuItem20.Text = "MenuItem20"
+        Me.MenuItem20.Text = "طباعة"
         '
         'GroupBox14
         '
@@ -516,7 +516,7 @@ Partial Class Form12
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(216, 123)
         Me.GroupBox14.TabIndex = 5
-        Me.GroupBox14.Text = "GroupBox14"
+        Me.GroupBox14.Text = ""
         Me.GroupBox14.Visible = False
         '
         'ListBox12
@@ -539,7 +539,7 @@ Partial Class Form12
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 7
-        Me.Label96.Text = "Label96"
+        Me.Label96.Text = "إخفاء القائمة"
         '
         'Label97
         '
@@ -547,7 +547,7 @@ Partial Class Form12
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 8
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = "إخفاء القائمة"
         '
         'ComboBox8
         '
@@ -562,7 +562,7 @@ Partial Class Form12
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
         Me.Label99.TabIndex = 10
-        Me.Label99.Text = "Label99"
+        Me.Label99.Text = ""
         '
         'ComboBox9
         '
@@ -577,7 +577,7 @@ Partial Class Form12
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
         Me.Label100.TabIndex = 12
-        Me.Label100.Text = "Label100"
+        Me.Label100.Text = ""
         '
         'ComboBox7
         '
@@ -599,7 +599,7 @@ Partial Class Form12
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
         Me.Label139.TabIndex = 15
-        Me.Label139.Text = "Label139"
+        Me.Label139.Text = ""
         '
         'ListBox69
         '
@@ -614,7 +614,7 @@ Partial Class Form12
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 17
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = "الخصم نسبة"
         '
         'RadioButton4
         '
@@ -622,7 +622,7 @@ Partial Class Form12
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 18
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = "بدون خصم"
         '
         'Label115
         '
@@ -630,7 +630,7 @@ Partial Class Form12
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
         Me.Label115.TabIndex = 19
-        Me.Label115.Text = "Label115"
+        Me.Label115.Text = ""
         '
         'Label116
         '
@@ -638,7 +638,7 @@ Partial Class Form12
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
         Me.Label116.TabIndex = 20
-        Me.Label116.Text = "Label116"
+        Me.Label116.Text = ""
         '
         'Label71
         '
@@ -646,7 +646,7 @@ Partial Class Form12
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 21
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         '
         'Button4
         '
@@ -654,7 +654,7 @@ Partial Class Form12
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 22
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "حفظ التعديلات"
         '
         'Button3
         '
@@ -662,7 +662,7 @@ Partial Class Form12
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 23
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "حفظ"
         '
         'ListBox7
         '
@@ -692,7 +692,7 @@ Partial Class Form12
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox9.TabIndex = 27
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -701,7 +701,7 @@ Partial Class Form12
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 0
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -709,7 +709,7 @@ Partial Class Form12
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 28
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -717,7 +717,7 @@ Partial Class Form12
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 29
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -725,7 +725,7 @@ Partial Class Form12
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 30
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'GroupBox10
         '
@@ -733,7 +733,7 @@ Partial Class Form12
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 31
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label25
@@ -742,7 +742,7 @@ Partial Class Form12
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 32
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'Label72
         '
@@ -750,7 +750,7 @@ Partial Class Form12
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 33
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = "دليل المواد"
         '
         'Button1
         '
@@ -758,7 +758,7 @@ Partial Class Form12
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 34
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "دليل المواد"
         '
         'Label73
         '
@@ -766,7 +766,7 @@ Partial Class Form12
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 35
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = ""
         '
         'DomainUpDown1
         '
@@ -782,7 +782,7 @@ Partial Class Form12
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 37
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = "إخفاء القائمة"
         '
         'Label78
         '
@@ -798,7 +798,7 @@ Partial Class Form12
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 39
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "إخفاء القائمة"
         '
         'ComboBox4
         '
@@ -813,7 +813,7 @@ Partial Class Form12
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 41
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'GroupBox11
         '
@@ -821,7 +821,7 @@ Partial Class Form12
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 42
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         '
         'Label80
         '
@@ -829,7 +829,7 @@ Partial Class Form12
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 43
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = "إخفاء القائمة"
         '
         'Label81
         '
@@ -837,7 +837,7 @@ Partial Class Form12
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 44
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button2
         '
@@ -845,7 +845,7 @@ Partial Class Form12
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 45
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Label82
         '
@@ -853,7 +853,7 @@ Partial Class Form12
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 46
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -861,7 +861,7 @@ Partial Class Form12
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 47
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -870,7 +870,7 @@ Partial Class Form12
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 48
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -878,7 +878,7 @@ Partial Class Form12
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 49
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label83
         '
@@ -886,7 +886,7 @@ Partial Class Form12
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 50
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = ""
         '
         'Label86
         '
@@ -894,7 +894,7 @@ Partial Class Form12
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 51
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button20
         '
@@ -902,7 +902,7 @@ Partial Class Form12
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 52
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إضافة"
         '
         'Button21
         '
@@ -910,7 +910,7 @@ Partial Class Form12
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 53
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "إغلاق"
         '
         'GroupBox13
         '
@@ -919,7 +919,7 @@ Partial Class Form12
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox13.TabIndex = 54
-        Me.GroupBox13.Text = "GroupBox13"
+        Me.GroupBox13.Text = ""
         Me.GroupBox13.Visible = False
         '
         'TextBox14
@@ -950,7 +950,7 @@ Partial Class Form12
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 57
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = "إخفاء القائمة"
         '
         'Label88
         '
@@ -958,7 +958,7 @@ Partial Class Form12
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 58
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = "مسح"
         '
         'Label89
         '
@@ -966,7 +966,7 @@ Partial Class Form12
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 59
-        Me.Label89.Text = "Label89"
+        Me.Label89.Text = "إلغاء"
         '
         'Label90
         '
@@ -974,7 +974,7 @@ Partial Class Form12
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 60
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = "إخفاء القائمة"
         '
         'PictureBox2
         '
@@ -996,7 +996,7 @@ Partial Class Form12
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 63
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = "إخفاء القائمة"
         '
         'TextBox13
         '
@@ -1011,7 +1011,7 @@ Partial Class Form12
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 65
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = "إخفاء القائمة"
         '
         'DateTimePicker1
         '
@@ -1029,7 +1029,7 @@ Partial Class Form12
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 67
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -1038,7 +1038,7 @@ Partial Class Form12
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -1046,7 +1046,7 @@ Partial Class Form12
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 68
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "اتصل بنا"
         '
         'Label218
         '
@@ -1054,7 +1054,7 @@ Partial Class Form12
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 69
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -1062,7 +1062,7 @@ Partial Class Form12
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 70
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -1070,7 +1070,7 @@ Partial Class Form12
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 71
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -1078,7 +1078,7 @@ Partial Class Form12
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 72
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'RadioButton1
         '
@@ -1086,7 +1086,7 @@ Partial Class Form12
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 73
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = "الخصم مبلغ"
         '
         'ComboBox19
         '
@@ -1101,7 +1101,7 @@ Partial Class Form12
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 75
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label46
         '
@@ -1109,7 +1109,7 @@ Partial Class Form12
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 76
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'Label98
         '
@@ -1117,7 +1117,7 @@ Partial Class Form12
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
         Me.Label98.TabIndex = 77
-        Me.Label98.Text = "Label98"
+        Me.Label98.Text = "تكبير النافذة"
         '
         'Label95
         '
@@ -1125,7 +1125,7 @@ Partial Class Form12
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 78
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = ""
         '
         'Label101
         '
@@ -1133,7 +1133,7 @@ Partial Class Form12
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 79
-        Me.Label101.Text = "Label101"
+        Me.Label101.Text = ""
         '
         'Label102
         '
@@ -1141,7 +1141,7 @@ Partial Class Form12
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(120, 20)
         Me.Label102.TabIndex = 80
-        Me.Label102.Text = "Label102"
+        Me.Label102.Text = ""
         '
         'ComboBox1
         '
@@ -1173,7 +1173,7 @@ Partial Class Form12
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 84
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "إخفاء القائمة"
         '
         'TextBox7
         '
@@ -1188,7 +1188,7 @@ Partial Class Form12
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 86
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "إخفاء القائمة"
         '
         'TextBox6
         '
@@ -1203,7 +1203,7 @@ Partial Class Form12
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 88
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "إخفاء القائمة"
         '
         'Label24
         '
@@ -1235,7 +1235,7 @@ Partial Class Form12
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 92
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "إخفاء القائمة"
         '
         'Label20
         '
@@ -1243,7 +1243,7 @@ Partial Class Form12
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 93
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "إخفاء القائمة"
         '
         'Label19
         '
@@ -1251,7 +1251,7 @@ Partial Class Form12
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 94
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = "إخفاء القائمة"
         '
         'Label17
         '
@@ -1259,7 +1259,7 @@ Partial Class Form12
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 95
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "حفظ"
         '
         'Label16
         '
@@ -1267,7 +1267,7 @@ Partial Class Form12
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 96
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "جديد"
         '
         'Label15
         '
@@ -1275,7 +1275,7 @@ Partial Class Form12
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 97
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "حفظ التعديلات"
         '
         'Label14
         '
@@ -1283,7 +1283,7 @@ Partial Class Form12
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 98
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "حذف"
         '
         'Label13
         '
@@ -1291,7 +1291,7 @@ Partial Class Form12
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 99
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "حفظ"
         '
         'Label18
         '
@@ -1299,7 +1299,7 @@ Partial Class Form12
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 100
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label12
         '
@@ -1307,7 +1307,7 @@ Partial Class Form12
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 101
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "الأول"
         '
         'Label11
         '
@@ -1315,7 +1315,7 @@ Partial Class Form12
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 102
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "التالي"
         '
         'Label10
         '
@@ -1323,7 +1323,7 @@ Partial Class Form12
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 103
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "السابق"
         '
         'Label9
         '
@@ -1331,7 +1331,7 @@ Partial Class Form12
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 104
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = "الأخير"
         '
         'DataGrid1
         '
@@ -1346,7 +1346,7 @@ Partial Class Form12
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 106
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -1354,7 +1354,7 @@ Partial Class Form12
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 107
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = "إخفاء القائمة"
         '
         'TextBox4
         '
@@ -1369,7 +1369,7 @@ Partial Class Form12
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 109
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'TextBox3
         '
@@ -1384,7 +1384,7 @@ Partial Class Form12
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 111
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'TextBox2
         '
@@ -1399,7 +1399,7 @@ Partial Class Form12
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 113
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'TextBox1
         '
@@ -1414,7 +1414,7 @@ Partial Class Form12
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 115
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'ListBox3
         '
@@ -1443,7 +1443,7 @@ Partial Class Form12
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 119
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "إخفاء القائمة"
         '
         'ComboBox2
         '
@@ -1473,42 +1473,42 @@ Partial Class Form12
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 1
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = ""
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 2
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = ""
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 3
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = ""
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 4
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = ""
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 5
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = ""
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 6
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = ""
         '
         'MenuItem37
         '
         Me.MenuItem37.Index = 7
-        Me.MenuItem37.Text = "MenuItem37"
+        Me.MenuItem37.Text = ""
         '
         'Label44
         '
@@ -1516,7 +1516,7 @@ Partial Class Form12
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 123
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "طباعة"
         '
         'Label1
         '
@@ -1524,7 +1524,7 @@ Partial Class Form12
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 124
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'Label48
         '
@@ -1540,7 +1540,7 @@ Partial Class Form12
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 126
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "إخفاء القائمة"
         '
         'Label2
         '
@@ -1556,7 +1556,7 @@ Partial Class Form12
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 128
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = "إخفاء القائمة"
         '
         'GroupBox1
         '
@@ -1564,7 +1564,7 @@ Partial Class Form12
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox1.TabIndex = 129
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         '
         'ListBox5
         '
@@ -1586,7 +1586,7 @@ Partial Class Form12
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 132
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إخفاء القائمة"
         '
         'TextBox9
         '
@@ -1601,7 +1601,7 @@ Partial Class Form12
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 134
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label36
         '
@@ -1609,7 +1609,7 @@ Partial Class Form12
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 135
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Label35
         '
@@ -1617,7 +1617,7 @@ Partial Class Form12
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 136
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label56
         '
@@ -1625,7 +1625,7 @@ Partial Class Form12
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 137
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = "إخفاء القائمة"
         '
         'TextBox11
         '
@@ -1640,7 +1640,7 @@ Partial Class Form12
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 139
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = "إخفاء القائمة"
         '
         'TextBox12
         '
@@ -1655,7 +1655,7 @@ Partial Class Form12
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 141
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إخفاء القائمة"
         '
         'Label59
         '
@@ -1663,7 +1663,7 @@ Partial Class Form12
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 142
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = "إخفاء القائمة"
         '
         'Button16
         '
@@ -1671,7 +1671,7 @@ Partial Class Form12
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 143
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = ""
         '
         'Button15
         '
@@ -1679,7 +1679,7 @@ Partial Class Form12
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 144
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = ""
         '
         'GroupBox2
         '
@@ -1687,7 +1687,7 @@ Partial Class Form12
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 145
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'Label40
@@ -1696,7 +1696,7 @@ Partial Class Form12
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 146
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Label39
         '
@@ -1704,7 +1704,7 @@ Partial Class Form12
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 147
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label38
         '
@@ -1720,7 +1720,7 @@ Partial Class Form12
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 149
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Button18
         '
@@ -1728,7 +1728,7 @@ Partial Class Form12
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 150
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = ""
         '
         'Button17
         '
@@ -1736,7 +1736,7 @@ Partial Class Form12
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 151
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = ""
         '
         'GroupBox3
         '
@@ -1749,7 +1749,7 @@ Partial Class Form12
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(216, 277)
         Me.GroupBox3.TabIndex = 152
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'ComboBox6
@@ -1794,7 +1794,7 @@ Partial Class Form12
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 153
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Label41
         '
@@ -1802,7 +1802,7 @@ Partial Class Form12
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 154
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label42
         '
@@ -1810,7 +1810,7 @@ Partial Class Form12
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 155
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label31
         '
@@ -1818,7 +1818,7 @@ Partial Class Form12
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 156
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'Button14
         '
@@ -1826,7 +1826,7 @@ Partial Class Form12
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 157
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = ""
         '
         'Button13
         '
@@ -1834,7 +1834,7 @@ Partial Class Form12
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 158
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = ""
         '
         'Button12
         '
@@ -1842,7 +1842,7 @@ Partial Class Form12
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 159
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = ""
         '
         'GroupBox4
         '
@@ -1850,7 +1850,7 @@ Partial Class Form12
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 160
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label32
         '
@@ -1858,7 +1858,7 @@ Partial Class Form12
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 161
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -1866,7 +1866,7 @@ Partial Class Form12
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 162
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label37
         '
@@ -1874,7 +1874,7 @@ Partial Class Form12
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 163
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Button11
         '
@@ -1882,7 +1882,7 @@ Partial Class Form12
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 164
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = ""
         '
         'GroupBox5
         '
@@ -1892,7 +1892,7 @@ Partial Class Form12
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox5.TabIndex = 165
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label53
@@ -1909,7 +1909,7 @@ Partial Class Form12
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 1
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = ""
         '
         'Label52
         '
@@ -1917,7 +1917,7 @@ Partial Class Form12
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 166
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label54
         '
@@ -1925,7 +1925,7 @@ Partial Class Form12
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 167
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'GroupBox6
         '
@@ -1935,7 +1935,7 @@ Partial Class Form12
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox6.TabIndex = 168
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label55
@@ -1944,7 +1944,7 @@ Partial Class Form12
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 0
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "متابعة"
         '
         'Button8
         '
@@ -1952,7 +1952,7 @@ Partial Class Form12
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 1
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "حفظ"
         '
         'Label60
         '
@@ -1960,7 +1960,7 @@ Partial Class Form12
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 169
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'Label61
         '
@@ -1968,7 +1968,7 @@ Partial Class Form12
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 170
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label62
         '
@@ -1976,7 +1976,7 @@ Partial Class Form12
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 171
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Button9
         '
@@ -1984,7 +1984,7 @@ Partial Class Form12
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 172
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = ""
         '
         'GroupBox7
         '
@@ -1995,7 +1995,7 @@ Partial Class Form12
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(262, 80)
         Me.GroupBox7.TabIndex = 173
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label64
@@ -2004,7 +2004,7 @@ Partial Class Form12
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 0
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = "إغلاق"
         '
         'Label65
         '
@@ -2012,7 +2012,7 @@ Partial Class Form12
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 1
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = "إغلاق"
         '
         'Button5
         '
@@ -2020,7 +2020,7 @@ Partial Class Form12
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 2
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "حفظ التعديلات"
         '
         'Label63
         '
@@ -2028,7 +2028,7 @@ Partial Class Form12
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 174
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'Label66
         '
@@ -2036,7 +2036,7 @@ Partial Class Form12
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 175
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -2044,7 +2044,7 @@ Partial Class Form12
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 176
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Button7
         '
@@ -2052,7 +2052,7 @@ Partial Class Form12
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 177
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = ""
         '
         'Button6
         '
@@ -2060,7 +2060,7 @@ Partial Class Form12
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 178
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = ""
         '
         'GroupBox8
         '
@@ -2068,7 +2068,7 @@ Partial Class Form12
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 179
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         '
         'Label68
         '
@@ -2076,7 +2076,7 @@ Partial Class Form12
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 180
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = ""
         '
         'Label69
         '
@@ -2084,7 +2084,7 @@ Partial Class Form12
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 181
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'Label70
         '
@@ -2092,7 +2092,7 @@ Partial Class Form12
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 182
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'ToolTip1
         '
