@@ -262,7 +262,7 @@ Partial Class Form3
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 0
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
@@ -270,7 +270,7 @@ Partial Class Form3
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 1
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -279,7 +279,7 @@ Partial Class Form3
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 2
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -287,7 +287,7 @@ Partial Class Form3
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 3
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -295,7 +295,7 @@ Partial Class Form3
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 4
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'Label82
         '
@@ -303,7 +303,7 @@ Partial Class Form3
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 5
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'Label73
         '
@@ -311,7 +311,7 @@ Partial Class Form3
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 6
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = "إخفاء القائمة"
         '
         'GroupBox12
         '
@@ -320,7 +320,7 @@ Partial Class Form3
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox12.TabIndex = 7
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.Visible = False
         '
         'Label75
@@ -329,7 +329,7 @@ Partial Class Form3
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 0
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "إغلاق"
         '
         'Label74
         '
@@ -337,7 +337,7 @@ Partial Class Form3
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 8
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Button21
         '
@@ -345,7 +345,7 @@ Partial Class Form3
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 9
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = ""
         '
         'Label76
         '
@@ -353,7 +353,7 @@ Partial Class Form3
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 10
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'Button22
         '
@@ -361,7 +361,7 @@ Partial Class Form3
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 11
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = ""
         '
         'Label57
         '
@@ -369,7 +369,7 @@ Partial Class Form3
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 12
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'ListBox5
         '
@@ -391,7 +391,7 @@ Partial Class Form3
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 15
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label40
         '
@@ -399,7 +399,7 @@ Partial Class Form3
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 16
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "إغلاق"
         '
         'Label38
         '
@@ -407,7 +407,7 @@ Partial Class Form3
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 17
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label39
         '
@@ -415,7 +415,7 @@ Partial Class Form3
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 18
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'GroupBox9
         '
@@ -423,7 +423,7 @@ Partial Class Form3
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 19
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label58
@@ -432,7 +432,7 @@ Partial Class Form3
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 20
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إغلاق"
         '
         'Label59
         '
@@ -440,7 +440,7 @@ Partial Class Form3
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 21
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'Label60
         '
@@ -448,7 +448,7 @@ Partial Class Form3
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 22
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'ListBox7
         '
@@ -463,7 +463,7 @@ Partial Class Form3
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 24
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label61
@@ -472,7 +472,7 @@ Partial Class Form3
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 25
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = "تجاهل وإضافة"
         '
         'Label62
         '
@@ -488,7 +488,7 @@ Partial Class Form3
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 27
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'Label64
         '
@@ -496,7 +496,7 @@ Partial Class Form3
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 28
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label65
         '
@@ -504,7 +504,7 @@ Partial Class Form3
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 29
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label66
         '
@@ -512,7 +512,7 @@ Partial Class Form3
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 30
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -520,7 +520,7 @@ Partial Class Form3
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 31
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Label68
         '
@@ -560,7 +560,7 @@ Partial Class Form3
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 36
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = "إغلاق"
         '
         'Button1
         '
@@ -568,7 +568,7 @@ Partial Class Form3
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 37
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "تجاهل وإضافة"
         '
         'Button2
         '
@@ -576,7 +576,7 @@ Partial Class Form3
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 38
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button3
         '
@@ -584,7 +584,7 @@ Partial Class Form3
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 39
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "إغلاق"
         '
         'Button4
         '
@@ -592,7 +592,7 @@ Partial Class Form3
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 40
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إلغاء"
         '
         'Button5
         '
@@ -600,7 +600,7 @@ Partial Class Form3
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 41
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "إغلاق"
         '
         'Button6
         '
@@ -608,7 +608,7 @@ Partial Class Form3
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 42
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "عرض الحسابات"
         '
         'Button7
         '
@@ -616,7 +616,7 @@ Partial Class Form3
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 43
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إغلاق"
         '
         'Button8
         '
@@ -632,7 +632,7 @@ Partial Class Form3
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 45
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "عرض الحسابات"
         '
         'Button10
         '
@@ -640,7 +640,7 @@ Partial Class Form3
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 46
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "متابعة"
         '
         'Button11
         '
@@ -648,7 +648,7 @@ Partial Class Form3
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 47
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -656,7 +656,7 @@ Partial Class Form3
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 48
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "إغلاق"
         '
         'Button13
         '
@@ -664,7 +664,7 @@ Partial Class Form3
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 49
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "اختيار"
         '
         'Button14
         '
@@ -672,7 +672,7 @@ Partial Class Form3
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 50
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إغلاق"
         '
         'Button15
         '
@@ -680,7 +680,7 @@ Partial Class Form3
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 51
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "إضافة"
         '
         'Button16
         '
@@ -688,7 +688,7 @@ Partial Class Form3
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 52
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "الحسابات"
         '
         'Button17
         '
@@ -696,7 +696,7 @@ Partial Class Form3
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 53
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "مسح"
         '
         'Button18
         '
@@ -704,7 +704,7 @@ Partial Class Form3
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 54
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "إغلاق"
         '
         'Button19
         '
@@ -712,7 +712,7 @@ Partial Class Form3
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 55
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "تنفيذ"
         '
         'ProgressBar1
         '
@@ -735,7 +735,7 @@ Partial Class Form3
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 58
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = ""
         '
         'Label78
         '
@@ -751,7 +751,7 @@ Partial Class Form3
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 60
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label3
         '
@@ -759,7 +759,7 @@ Partial Class Form3
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 61
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'Label5
         '
@@ -767,7 +767,7 @@ Partial Class Form3
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 62
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label7
         '
@@ -783,7 +783,7 @@ Partial Class Form3
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 64
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'Label9
         '
@@ -823,7 +823,7 @@ Partial Class Form3
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 69
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label14
         '
@@ -831,7 +831,7 @@ Partial Class Form3
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 70
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "التالي"
         '
         'Label15
         '
@@ -839,7 +839,7 @@ Partial Class Form3
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 71
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "السابق"
         '
         'Label16
         '
@@ -847,7 +847,7 @@ Partial Class Form3
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 72
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأخير"
         '
         'TextBox1
         '
@@ -869,7 +869,7 @@ Partial Class Form3
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 75
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'Label27
         '
@@ -877,7 +877,7 @@ Partial Class Form3
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 76
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ وإغلاق"
         '
         'Label26
         '
@@ -885,7 +885,7 @@ Partial Class Form3
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 77
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label25
         '
@@ -893,7 +893,7 @@ Partial Class Form3
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 78
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label24
         '
@@ -901,7 +901,7 @@ Partial Class Form3
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 79
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label20
         '
@@ -909,7 +909,7 @@ Partial Class Form3
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 80
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "حفظ"
         '
         'Label21
         '
@@ -917,7 +917,7 @@ Partial Class Form3
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 81
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'GroupBox1
         '
@@ -926,7 +926,7 @@ Partial Class Form3
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 82
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -943,7 +943,7 @@ Partial Class Form3
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 83
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "إغلاق"
         '
         'Label29
         '
@@ -951,7 +951,7 @@ Partial Class Form3
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 84
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "تنفيذ"
         '
         'GroupBox2
         '
@@ -960,7 +960,7 @@ Partial Class Form3
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox2.TabIndex = 85
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox6
@@ -976,7 +976,7 @@ Partial Class Form3
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 86
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "مسح"
         '
         'Label35
         '
@@ -984,7 +984,7 @@ Partial Class Form3
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 87
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "الحسابات"
         '
         'Label34
         '
@@ -992,7 +992,7 @@ Partial Class Form3
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 88
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إخفاء القائمة"
         '
         'Label33
         '
@@ -1000,7 +1000,7 @@ Partial Class Form3
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 89
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "إخفاء القائمة"
         '
         'Label32
         '
@@ -1008,7 +1008,7 @@ Partial Class Form3
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 90
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "إخفاء القائمة"
         '
         'Label31
         '
@@ -1016,7 +1016,7 @@ Partial Class Form3
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 91
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إخفاء القائمة"
         '
         'ListBox2
         '
@@ -1060,7 +1060,7 @@ Partial Class Form3
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 97
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'GroupBox3
         '
@@ -1071,7 +1071,7 @@ Partial Class Form3
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 98
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1087,7 +1087,7 @@ Partial Class Form3
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 1
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إضافة"
         '
         'ListBox1
         '
@@ -1102,7 +1102,7 @@ Partial Class Form3
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 99
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إغلاق"
         '
         'Label42
         '
@@ -1110,7 +1110,7 @@ Partial Class Form3
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 100
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "اختيار"
         '
         'MainMenu1
         '
@@ -1119,52 +1119,52 @@ Partial Class Form3
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = ""
         '
         'MenuItem9
         '
         Me.MenuItem9.Index = 1
-        Me.MenuItem9.Text = "MenuItem9"
+        Me.MenuItem9.Text = "طباعة"
         '
         'MenuItem10
         '
         Me.MenuItem10.Index = 2
-        Me.MenuItem10.Text = "MenuItem10"
+        Me.MenuItem10.Text = "تجاهل وتعديل"
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 3
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 4
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = ""
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 5
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = ""
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 6
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = ""
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 7
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = ""
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 8
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = ""
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 9
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = "حفظ"
         '
         'Label17
         '
@@ -1172,7 +1172,7 @@ Partial Class Form3
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 101
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = "طباعة"
         '
         'PictureBox2
         '
@@ -1187,7 +1187,7 @@ Partial Class Form3
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 103
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = "إخفاء القائمة"
         '
         'Label19
         '
@@ -1195,7 +1195,7 @@ Partial Class Form3
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 104
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label22
         '
@@ -1203,7 +1203,7 @@ Partial Class Form3
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 105
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'GroupBox5
         '
@@ -1212,7 +1212,7 @@ Partial Class Form3
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 106
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label2
@@ -1229,7 +1229,7 @@ Partial Class Form3
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 107
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "إغلاق"
         '
         'Label44
         '
@@ -1237,7 +1237,7 @@ Partial Class Form3
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 108
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'DataGrid1
         '
@@ -1252,7 +1252,7 @@ Partial Class Form3
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 110
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "إخفاء القائمة"
         '
         'DateTimePicker2
         '
@@ -1281,7 +1281,7 @@ Partial Class Form3
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 114
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label45
@@ -1290,7 +1290,7 @@ Partial Class Form3
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 115
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label46
         '
@@ -1298,7 +1298,7 @@ Partial Class Form3
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 116
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "متابعة"
         '
         'Label47
         '
@@ -1306,7 +1306,7 @@ Partial Class Form3
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 117
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = "عرض الحسابات"
         '
         'Label48
         '
@@ -1314,7 +1314,7 @@ Partial Class Form3
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 118
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'GroupBox7
         '
@@ -1322,7 +1322,7 @@ Partial Class Form3
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 119
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label49
@@ -1331,7 +1331,7 @@ Partial Class Form3
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 120
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label50
         '
@@ -1339,7 +1339,7 @@ Partial Class Form3
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 121
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = "إغلاق"
         '
         'Label51
         '
@@ -1347,7 +1347,7 @@ Partial Class Form3
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 122
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "عرض الحسابات"
         '
         'Label52
         '
@@ -1355,7 +1355,7 @@ Partial Class Form3
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 123
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -1363,7 +1363,7 @@ Partial Class Form3
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 124
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'GroupBox8
         '
@@ -1371,7 +1371,7 @@ Partial Class Form3
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 125
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Label54
@@ -1380,7 +1380,7 @@ Partial Class Form3
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 126
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'Label55
         '
@@ -1388,7 +1388,7 @@ Partial Class Form3
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 127
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "إغلاق"
         '
         'Label56
         '
@@ -1396,7 +1396,7 @@ Partial Class Form3
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 128
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = "إلغاء"
         '
         'DateTimePicker1
         '
@@ -1411,7 +1411,7 @@ Partial Class Form3
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 130
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'Label77
         '
@@ -1419,7 +1419,7 @@ Partial Class Form3
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 131
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'TextBox8
         '
@@ -1435,7 +1435,7 @@ Partial Class Form3
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 133
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -1444,7 +1444,7 @@ Partial Class Form3
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -1452,7 +1452,7 @@ Partial Class Form3
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 134
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -1460,7 +1460,7 @@ Partial Class Form3
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 135
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -1468,7 +1468,7 @@ Partial Class Form3
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 136
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -1476,7 +1476,7 @@ Partial Class Form3
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 137
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -1484,7 +1484,7 @@ Partial Class Form3
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 138
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'ComboBox19
         '
@@ -1506,7 +1506,7 @@ Partial Class Form3
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 141
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = ""
         '
         'ToolTip1
         '
