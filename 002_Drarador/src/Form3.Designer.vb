@@ -624,7 +624,7 @@ Partial Class Form3
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 44
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "إلغاء"
         '
         'Button9
         '
