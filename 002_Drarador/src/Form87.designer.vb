@@ -533,7 +533,7 @@ Partial Class Form87
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 1
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'Label93
         '
@@ -541,7 +541,7 @@ Partial Class Form87
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 2
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'TextBox14
         '
@@ -556,7 +556,7 @@ Partial Class Form87
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 4
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = ""
         '
         'TextBox15
         '
@@ -571,7 +571,7 @@ Partial Class Form87
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
         Me.Label98.TabIndex = 6
-        Me.Label98.Text = "Label98"
+        Me.Label98.Text = ""
         '
         'Label99
         '
@@ -579,7 +579,7 @@ Partial Class Form87
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
         Me.Label99.TabIndex = 7
-        Me.Label99.Text = "Label99"
+        Me.Label99.Text = ""
         '
         'Label100
         '
@@ -587,7 +587,7 @@ Partial Class Form87
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
         Me.Label100.TabIndex = 8
-        Me.Label100.Text = "Label100"
+        Me.Label100.Text = ""
         '
         'TextBox74
         '
@@ -602,7 +602,7 @@ Partial Class Form87
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 10
-        Me.Label101.Text = "Label101"
+        Me.Label101.Text = ""
         '
         'TextBox75
         '
@@ -617,7 +617,7 @@ Partial Class Form87
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(120, 20)
         Me.Label102.TabIndex = 12
-        Me.Label102.Text = "Label102"
+        Me.Label102.Text = ""
         '
         'TextBox76
         '
@@ -632,7 +632,7 @@ Partial Class Form87
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 14
-        Me.Label103.Text = "Label103"
+        Me.Label103.Text = ""
         '
         'TextBox77
         '
@@ -647,7 +647,7 @@ Partial Class Form87
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 16
-        Me.Label104.Text = "Label104"
+        Me.Label104.Text = ""
         '
         'TextBox78
         '
@@ -662,7 +662,7 @@ Partial Class Form87
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
         Me.Label105.TabIndex = 18
-        Me.Label105.Text = "Label105"
+        Me.Label105.Text = ""
         '
         'TextBox9
         '
@@ -677,7 +677,7 @@ Partial Class Form87
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 20
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'TextBox12
         '
@@ -692,7 +692,7 @@ Partial Class Form87
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 22
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'TextBox13
         '
@@ -707,7 +707,7 @@ Partial Class Form87
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 24
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'TextBox10
         '
@@ -722,7 +722,7 @@ Partial Class Form87
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 26
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'TextBox11
         '
@@ -737,7 +737,7 @@ Partial Class Form87
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 28
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label21
         '
@@ -745,7 +745,7 @@ Partial Class Form87
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 29
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'TextBox84
         '
@@ -767,7 +767,7 @@ Partial Class Form87
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 32
-        Me.Label106.Text = "Label106"
+        Me.Label106.Text = ""
         '
         'Label94
         '
@@ -775,7 +775,7 @@ Partial Class Form87
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 33
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = ""
         '
         'Label95
         '
@@ -783,7 +783,7 @@ Partial Class Form87
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 34
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = ""
         '
         'TextBox82
         '
@@ -798,7 +798,7 @@ Partial Class Form87
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 36
-        Me.Label96.Text = "Label96"
+        Me.Label96.Text = ""
         '
         'Panel5
         '
@@ -815,7 +815,7 @@ Partial Class Form87
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'RadioButton2
         '
@@ -823,7 +823,7 @@ Partial Class Form87
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'Label120
         '
@@ -831,7 +831,7 @@ Partial Class Form87
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 38
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = ""
         '
         'Label8
         '
@@ -847,7 +847,7 @@ Partial Class Form87
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 40
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Label6
         '
@@ -872,7 +872,7 @@ Partial Class Form87
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = "RadioButton8"
+        Me.RadioButton8.Text = ""
         '
         'RadioButton7
         '
@@ -880,7 +880,7 @@ Partial Class Form87
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "RadioButton7"
+        Me.RadioButton7.Text = ""
         '
         'Panel10
         '
@@ -918,7 +918,7 @@ Partial Class Form87
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 1
-        Me.Label107.Text = "Label107"
+        Me.Label107.Text = ""
         '
         'Label111
         '
@@ -926,7 +926,7 @@ Partial Class Form87
         Me.Label111.Name = "Label111"
         Me.Label111.Size = New System.Drawing.Size(120, 20)
         Me.Label111.TabIndex = 2
-        Me.Label111.Text = "Label111"
+        Me.Label111.Text = ""
         '
         'Label112
         '
@@ -934,7 +934,7 @@ Partial Class Form87
         Me.Label112.Name = "Label112"
         Me.Label112.Size = New System.Drawing.Size(120, 20)
         Me.Label112.TabIndex = 3
-        Me.Label112.Text = "Label112"
+        Me.Label112.Text = ""
         '
         'Label118
         '
@@ -942,7 +942,7 @@ Partial Class Form87
         Me.Label118.Name = "Label118"
         Me.Label118.Size = New System.Drawing.Size(120, 20)
         Me.Label118.TabIndex = 4
-        Me.Label118.Text = "Label118"
+        Me.Label118.Text = ""
         '
         'TextBox96
         '
@@ -957,7 +957,7 @@ Partial Class Form87
         Me.Label121.Name = "Label121"
         Me.Label121.Size = New System.Drawing.Size(120, 20)
         Me.Label121.TabIndex = 6
-        Me.Label121.Text = "Label121"
+        Me.Label121.Text = ""
         '
         'TextBox97
         '
@@ -972,7 +972,7 @@ Partial Class Form87
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 8
-        Me.Label122.Text = "Label122"
+        Me.Label122.Text = ""
         '
         'TextBox98
         '
@@ -987,7 +987,7 @@ Partial Class Form87
         Me.Label123.Name = "Label123"
         Me.Label123.Size = New System.Drawing.Size(120, 20)
         Me.Label123.TabIndex = 10
-        Me.Label123.Text = "Label123"
+        Me.Label123.Text = ""
         '
         'TextBox99
         '
@@ -1002,7 +1002,7 @@ Partial Class Form87
         Me.Label124.Name = "Label124"
         Me.Label124.Size = New System.Drawing.Size(120, 20)
         Me.Label124.TabIndex = 12
-        Me.Label124.Text = "Label124"
+        Me.Label124.Text = ""
         '
         'Label125
         '
@@ -1010,7 +1010,7 @@ Partial Class Form87
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 13
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = ""
         '
         'Label56
         '
@@ -1018,7 +1018,7 @@ Partial Class Form87
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 14
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label55
         '
@@ -1026,7 +1026,7 @@ Partial Class Form87
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 15
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'RadioButton5
         '
@@ -1034,7 +1034,7 @@ Partial Class Form87
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 44
-        Me.RadioButton5.Text = "RadioButton5"
+        Me.RadioButton5.Text = ""
         '
         'RadioButton6
         '
@@ -1042,7 +1042,7 @@ Partial Class Form87
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 45
-        Me.RadioButton6.Text = "RadioButton6"
+        Me.RadioButton6.Text = ""
         '
         'Panel9
         '
@@ -1073,7 +1073,7 @@ Partial Class Form87
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 1
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'Label119
         '
@@ -1081,7 +1081,7 @@ Partial Class Form87
         Me.Label119.Name = "Label119"
         Me.Label119.Size = New System.Drawing.Size(120, 20)
         Me.Label119.TabIndex = 2
-        Me.Label119.Text = "Label119"
+        Me.Label119.Text = ""
         '
         'Label128
         '
@@ -1089,7 +1089,7 @@ Partial Class Form87
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New System.Drawing.Size(120, 20)
         Me.Label128.TabIndex = 3
-        Me.Label128.Text = "Label128"
+        Me.Label128.Text = ""
         '
         'TextBox104
         '
@@ -1104,7 +1104,7 @@ Partial Class Form87
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New System.Drawing.Size(120, 20)
         Me.Label129.TabIndex = 5
-        Me.Label129.Text = "Label129"
+        Me.Label129.Text = ""
         '
         'RadioButton3
         '
@@ -1112,7 +1112,7 @@ Partial Class Form87
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 6
-        Me.RadioButton3.Text = "RadioButton3"
+        Me.RadioButton3.Text = ""
         '
         'RadioButton4
         '
@@ -1120,7 +1120,7 @@ Partial Class Form87
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 7
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.RadioButton4.Text = ""
         '
         'Label9
         '
@@ -1128,7 +1128,7 @@ Partial Class Form87
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 8
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Panel8
         '
@@ -1169,7 +1169,7 @@ Partial Class Form87
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
         Me.Label109.TabIndex = 2
-        Me.Label109.Text = "Label109"
+        Me.Label109.Text = ""
         '
         'Label108
         '
@@ -1177,7 +1177,7 @@ Partial Class Form87
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(120, 20)
         Me.Label108.TabIndex = 3
-        Me.Label108.Text = "Label108"
+        Me.Label108.Text = ""
         '
         'TextBox80
         '
@@ -1199,7 +1199,7 @@ Partial Class Form87
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
         Me.Label110.TabIndex = 6
-        Me.Label110.Text = "Label110"
+        Me.Label110.Text = ""
         '
         'RadioButton9
         '
@@ -1207,7 +1207,7 @@ Partial Class Form87
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 7
-        Me.RadioButton9.Text = "RadioButton9"
+        Me.RadioButton9.Text = ""
         '
         'RadioButton10
         '
@@ -1215,7 +1215,7 @@ Partial Class Form87
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton10.TabIndex = 8
-        Me.RadioButton10.Text = "RadioButton10"
+        Me.RadioButton10.Text = ""
         '
         'Label51
         '
@@ -1223,7 +1223,7 @@ Partial Class Form87
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 9
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label53
         '
@@ -1231,7 +1231,7 @@ Partial Class Form87
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 10
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'Label54
         '
@@ -1239,7 +1239,7 @@ Partial Class Form87
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 11
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'Panel7
         '
@@ -1257,7 +1257,7 @@ Partial Class Form87
         Me.RadioButton57.Name = "RadioButton57"
         Me.RadioButton57.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton57.TabIndex = 0
-        Me.RadioButton57.Text = "RadioButton57"
+        Me.RadioButton57.Text = ""
         '
         'RadioButton58
         '
@@ -1265,7 +1265,7 @@ Partial Class Form87
         Me.RadioButton58.Name = "RadioButton58"
         Me.RadioButton58.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton58.TabIndex = 1
-        Me.RadioButton58.Text = "RadioButton58"
+        Me.RadioButton58.Text = ""
         '
         'RadioButton61
         '
@@ -1273,7 +1273,7 @@ Partial Class Form87
         Me.RadioButton61.Name = "RadioButton61"
         Me.RadioButton61.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton61.TabIndex = 2
-        Me.RadioButton61.Text = "RadioButton61"
+        Me.RadioButton61.Text = ""
         '
         'Panel23
         '
@@ -1290,7 +1290,7 @@ Partial Class Form87
         Me.RadioButton33.Name = "RadioButton33"
         Me.RadioButton33.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton33.TabIndex = 0
-        Me.RadioButton33.Text = "RadioButton33"
+        Me.RadioButton33.Text = ""
         '
         'RadioButton34
         '
@@ -1298,7 +1298,7 @@ Partial Class Form87
         Me.RadioButton34.Name = "RadioButton34"
         Me.RadioButton34.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton34.TabIndex = 1
-        Me.RadioButton34.Text = "RadioButton34"
+        Me.RadioButton34.Text = ""
         '
         'Panel15
         '
@@ -1315,7 +1315,7 @@ Partial Class Form87
         Me.RadioButton17.Name = "RadioButton17"
         Me.RadioButton17.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton17.TabIndex = 0
-        Me.RadioButton17.Text = "RadioButton17"
+        Me.RadioButton17.Text = ""
         '
         'RadioButton18
         '
@@ -1323,7 +1323,7 @@ Partial Class Form87
         Me.RadioButton18.Name = "RadioButton18"
         Me.RadioButton18.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton18.TabIndex = 1
-        Me.RadioButton18.Text = "RadioButton18"
+        Me.RadioButton18.Text = ""
         '
         'Panel24
         '
@@ -1340,7 +1340,7 @@ Partial Class Form87
         Me.RadioButton35.Name = "RadioButton35"
         Me.RadioButton35.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton35.TabIndex = 0
-        Me.RadioButton35.Text = "RadioButton35"
+        Me.RadioButton35.Text = ""
         '
         'RadioButton36
         '
@@ -1348,7 +1348,7 @@ Partial Class Form87
         Me.RadioButton36.Name = "RadioButton36"
         Me.RadioButton36.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton36.TabIndex = 1
-        Me.RadioButton36.Text = "RadioButton36"
+        Me.RadioButton36.Text = ""
         '
         'Panel14
         '
@@ -1365,7 +1365,7 @@ Partial Class Form87
         Me.RadioButton15.Name = "RadioButton15"
         Me.RadioButton15.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton15.TabIndex = 0
-        Me.RadioButton15.Text = "RadioButton15"
+        Me.RadioButton15.Text = ""
         '
         'RadioButton16
         '
@@ -1373,7 +1373,7 @@ Partial Class Form87
         Me.RadioButton16.Name = "RadioButton16"
         Me.RadioButton16.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton16.TabIndex = 1
-        Me.RadioButton16.Text = "RadioButton16"
+        Me.RadioButton16.Text = ""
         '
         'Panel25
         '
@@ -1390,7 +1390,7 @@ Partial Class Form87
         Me.RadioButton37.Name = "RadioButton37"
         Me.RadioButton37.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton37.TabIndex = 0
-        Me.RadioButton37.Text = "RadioButton37"
+        Me.RadioButton37.Text = ""
         '
         'RadioButton38
         '
@@ -1398,7 +1398,7 @@ Partial Class Form87
         Me.RadioButton38.Name = "RadioButton38"
         Me.RadioButton38.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton38.TabIndex = 1
-        Me.RadioButton38.Text = "RadioButton38"
+        Me.RadioButton38.Text = ""
         '
         'Panel16
         '
@@ -1415,7 +1415,7 @@ Partial Class Form87
         Me.RadioButton19.Name = "RadioButton19"
         Me.RadioButton19.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton19.TabIndex = 0
-        Me.RadioButton19.Text = "RadioButton19"
+        Me.RadioButton19.Text = ""
         '
         'RadioButton20
         '
@@ -1423,7 +1423,7 @@ Partial Class Form87
         Me.RadioButton20.Name = "RadioButton20"
         Me.RadioButton20.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton20.TabIndex = 1
-        Me.RadioButton20.Text = "RadioButton20"
+        Me.RadioButton20.Text = ""
         '
         'Panel26
         '
@@ -1440,7 +1440,7 @@ Partial Class Form87
         Me.RadioButton39.Name = "RadioButton39"
         Me.RadioButton39.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton39.TabIndex = 0
-        Me.RadioButton39.Text = "RadioButton39"
+        Me.RadioButton39.Text = ""
         '
         'RadioButton40
         '
@@ -1448,7 +1448,7 @@ Partial Class Form87
         Me.RadioButton40.Name = "RadioButton40"
         Me.RadioButton40.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton40.TabIndex = 1
-        Me.RadioButton40.Text = "RadioButton40"
+        Me.RadioButton40.Text = ""
         '
         'Panel13
         '
@@ -1465,7 +1465,7 @@ Partial Class Form87
         Me.RadioButton13.Name = "RadioButton13"
         Me.RadioButton13.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton13.TabIndex = 0
-        Me.RadioButton13.Text = "RadioButton13"
+        Me.RadioButton13.Text = ""
         '
         'RadioButton14
         '
@@ -1473,7 +1473,7 @@ Partial Class Form87
         Me.RadioButton14.Name = "RadioButton14"
         Me.RadioButton14.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton14.TabIndex = 1
-        Me.RadioButton14.Text = "RadioButton14"
+        Me.RadioButton14.Text = ""
         '
         'Panel17
         '
@@ -1490,7 +1490,7 @@ Partial Class Form87
         Me.RadioButton21.Name = "RadioButton21"
         Me.RadioButton21.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton21.TabIndex = 0
-        Me.RadioButton21.Text = "RadioButton21"
+        Me.RadioButton21.Text = ""
         '
         'RadioButton22
         '
@@ -1498,7 +1498,7 @@ Partial Class Form87
         Me.RadioButton22.Name = "RadioButton22"
         Me.RadioButton22.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton22.TabIndex = 1
-        Me.RadioButton22.Text = "RadioButton22"
+        Me.RadioButton22.Text = ""
         '
         'Panel12
         '
@@ -1515,7 +1515,7 @@ Partial Class Form87
         Me.RadioButton59.Name = "RadioButton59"
         Me.RadioButton59.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton59.TabIndex = 0
-        Me.RadioButton59.Text = "RadioButton59"
+        Me.RadioButton59.Text = ""
         '
         'RadioButton60
         '
@@ -1523,7 +1523,7 @@ Partial Class Form87
         Me.RadioButton60.Name = "RadioButton60"
         Me.RadioButton60.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton60.TabIndex = 1
-        Me.RadioButton60.Text = "RadioButton60"
+        Me.RadioButton60.Text = ""
         '
         'Panel18
         '
@@ -1540,7 +1540,7 @@ Partial Class Form87
         Me.RadioButton23.Name = "RadioButton23"
         Me.RadioButton23.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton23.TabIndex = 0
-        Me.RadioButton23.Text = "RadioButton23"
+        Me.RadioButton23.Text = ""
         '
         'RadioButton24
         '
@@ -1548,7 +1548,7 @@ Partial Class Form87
         Me.RadioButton24.Name = "RadioButton24"
         Me.RadioButton24.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton24.TabIndex = 1
-        Me.RadioButton24.Text = "RadioButton24"
+        Me.RadioButton24.Text = ""
         '
         'Panel11
         '
@@ -1565,7 +1565,7 @@ Partial Class Form87
         Me.RadioButton42.Name = "RadioButton42"
         Me.RadioButton42.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton42.TabIndex = 0
-        Me.RadioButton42.Text = "RadioButton42"
+        Me.RadioButton42.Text = ""
         '
         'RadioButton41
         '
@@ -1573,7 +1573,7 @@ Partial Class Form87
         Me.RadioButton41.Name = "RadioButton41"
         Me.RadioButton41.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton41.TabIndex = 1
-        Me.RadioButton41.Text = "RadioButton41"
+        Me.RadioButton41.Text = ""
         '
         'Panel19
         '
@@ -1590,7 +1590,7 @@ Partial Class Form87
         Me.RadioButton25.Name = "RadioButton25"
         Me.RadioButton25.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton25.TabIndex = 0
-        Me.RadioButton25.Text = "RadioButton25"
+        Me.RadioButton25.Text = ""
         '
         'RadioButton26
         '
@@ -1598,7 +1598,7 @@ Partial Class Form87
         Me.RadioButton26.Name = "RadioButton26"
         Me.RadioButton26.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton26.TabIndex = 1
-        Me.RadioButton26.Text = "RadioButton26"
+        Me.RadioButton26.Text = ""
         '
         'Label40
         '
@@ -1606,7 +1606,7 @@ Partial Class Form87
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 62
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'TextBox33
         '
@@ -1621,7 +1621,7 @@ Partial Class Form87
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 64
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'TextBox34
         '
@@ -1636,7 +1636,7 @@ Partial Class Form87
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 66
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'TextBox35
         '
@@ -1651,7 +1651,7 @@ Partial Class Form87
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 68
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'TextBox36
         '
@@ -1666,7 +1666,7 @@ Partial Class Form87
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 70
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label41
         '
@@ -1674,7 +1674,7 @@ Partial Class Form87
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 71
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Panel2
         '
@@ -1691,7 +1691,7 @@ Partial Class Form87
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton11.TabIndex = 0
-        Me.RadioButton11.Text = "RadioButton11"
+        Me.RadioButton11.Text = ""
         '
         'RadioButton12
         '
@@ -1699,7 +1699,7 @@ Partial Class Form87
         Me.RadioButton12.Name = "RadioButton12"
         Me.RadioButton12.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton12.TabIndex = 1
-        Me.RadioButton12.Text = "RadioButton12"
+        Me.RadioButton12.Text = ""
         '
         'TextBox39
         '
@@ -1721,7 +1721,7 @@ Partial Class Form87
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 75
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'TextBox51
         '
@@ -1736,7 +1736,7 @@ Partial Class Form87
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 77
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'TextBox52
         '
@@ -1751,7 +1751,7 @@ Partial Class Form87
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 79
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'TextBox53
         '
@@ -1766,7 +1766,7 @@ Partial Class Form87
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 81
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'TextBox54
         '
@@ -1781,7 +1781,7 @@ Partial Class Form87
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 83
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'TextBox55
         '
@@ -1796,7 +1796,7 @@ Partial Class Form87
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 85
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'TextBox56
         '
@@ -1811,7 +1811,7 @@ Partial Class Form87
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 87
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = ""
         '
         'Panel3
         '
@@ -1900,7 +1900,7 @@ Partial Class Form87
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 1
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = ""
         '
         'TextBox63
         '
@@ -1915,7 +1915,7 @@ Partial Class Form87
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 3
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'TextBox64
         '
@@ -1930,7 +1930,7 @@ Partial Class Form87
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 5
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'TextBox68
         '
@@ -1945,7 +1945,7 @@ Partial Class Form87
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 7
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = ""
         '
         'TextBox69
         '
@@ -1960,7 +1960,7 @@ Partial Class Form87
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 9
-        Me.Label89.Text = "Label89"
+        Me.Label89.Text = ""
         '
         'TextBox67
         '
@@ -1975,7 +1975,7 @@ Partial Class Form87
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 11
-        Me.Label78.Text = "Label78"
+        Me.Label78.Text = ""
         '
         'TextBox66
         '
@@ -1990,7 +1990,7 @@ Partial Class Form87
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 13
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'TextBox65
         '
@@ -2005,7 +2005,7 @@ Partial Class Form87
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 15
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'TextBox46
         '
@@ -2020,7 +2020,7 @@ Partial Class Form87
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 17
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'TextBox72
         '
@@ -2035,7 +2035,7 @@ Partial Class Form87
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 19
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = ""
         '
         'TextBox70
         '
@@ -2050,7 +2050,7 @@ Partial Class Form87
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 21
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'TextBox71
         '
@@ -2065,7 +2065,7 @@ Partial Class Form87
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 23
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = ""
         '
         'Label15
         '
@@ -2073,7 +2073,7 @@ Partial Class Form87
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 24
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label48
         '
@@ -2081,7 +2081,7 @@ Partial Class Form87
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 25
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'Label49
         '
@@ -2089,7 +2089,7 @@ Partial Class Form87
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 26
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label52
         '
@@ -2097,7 +2097,7 @@ Partial Class Form87
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 27
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'TextBox44
         '
@@ -2112,7 +2112,7 @@ Partial Class Form87
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 29
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -2120,7 +2120,7 @@ Partial Class Form87
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 30
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'TextBox48
         '
@@ -2135,7 +2135,7 @@ Partial Class Form87
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 32
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'TextBox49
         '
@@ -2150,7 +2150,7 @@ Partial Class Form87
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 34
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'TextBox50
         '
@@ -2165,7 +2165,7 @@ Partial Class Form87
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 36
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label59
         '
@@ -2173,7 +2173,7 @@ Partial Class Form87
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 37
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'TextBox41
         '
@@ -2202,7 +2202,7 @@ Partial Class Form87
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 41
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'TextBox38
         '
@@ -2217,7 +2217,7 @@ Partial Class Form87
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 43
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label69
         '
@@ -2225,7 +2225,7 @@ Partial Class Form87
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 44
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'TextBox43
         '
@@ -2240,7 +2240,7 @@ Partial Class Form87
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 46
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         '
         'TextBox45
         '
@@ -2255,7 +2255,7 @@ Partial Class Form87
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 48
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = ""
         '
         'Label73
         '
@@ -2263,7 +2263,7 @@ Partial Class Form87
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 49
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = ""
         '
         'Label74
         '
@@ -2271,7 +2271,7 @@ Partial Class Form87
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 50
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'Label75
         '
@@ -2279,7 +2279,7 @@ Partial Class Form87
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 51
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = ""
         '
         'TextBox47
         '
@@ -2294,7 +2294,7 @@ Partial Class Form87
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 53
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = ""
         '
         'TextBox57
         '
@@ -2309,7 +2309,7 @@ Partial Class Form87
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 55
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'TextBox58
         '
@@ -2324,7 +2324,7 @@ Partial Class Form87
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 57
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = ""
         '
         'TextBox59
         '
@@ -2339,7 +2339,7 @@ Partial Class Form87
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 59
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'TextBox60
         '
@@ -2354,7 +2354,7 @@ Partial Class Form87
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 61
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = ""
         '
         'TextBox61
         '
@@ -2369,7 +2369,7 @@ Partial Class Form87
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 63
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = ""
         '
         'TextBox2
         '
@@ -2405,7 +2405,7 @@ Partial Class Form87
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 90
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'Label2
         '
@@ -2413,7 +2413,7 @@ Partial Class Form87
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 91
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'ComboBox2
         '
@@ -2435,22 +2435,22 @@ Partial Class Form87
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "ColumnHeader3"
+        Me.ColumnHeader3.Text = ""
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = "ColumnHeader4"
+        Me.ColumnHeader4.Text = ""
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "ColumnHeader1"
+        Me.ColumnHeader1.Text = ""
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "ColumnHeader2"
+        Me.ColumnHeader2.Text = ""
         Me.ColumnHeader2.Width = 100
         '
         'TabControl1
@@ -2474,7 +2474,7 @@ Partial Class Form87
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Size = New System.Drawing.Size(0, 0)
         Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = "TabPage1"
+        Me.TabPage1.Text = ""
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'TabPage2
@@ -2484,7 +2484,7 @@ Partial Class Form87
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(0, 0)
         Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Text = ""
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'TabPage3
@@ -2494,7 +2494,7 @@ Partial Class Form87
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage3.Size = New System.Drawing.Size(0, 0)
         Me.TabPage3.TabIndex = 2
-        Me.TabPage3.Text = "TabPage3"
+        Me.TabPage3.Text = ""
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'TabPage4
@@ -2504,7 +2504,7 @@ Partial Class Form87
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage4.Size = New System.Drawing.Size(0, 0)
         Me.TabPage4.TabIndex = 3
-        Me.TabPage4.Text = "TabPage4"
+        Me.TabPage4.Text = ""
         Me.TabPage4.UseVisualStyleBackColor = True
         '
         'TabPage5
@@ -2514,7 +2514,7 @@ Partial Class Form87
         Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage5.Size = New System.Drawing.Size(0, 0)
         Me.TabPage5.TabIndex = 4
-        Me.TabPage5.Text = "TabPage5"
+        Me.TabPage5.Text = ""
         Me.TabPage5.UseVisualStyleBackColor = True
         '
         'TabPage6
@@ -2524,7 +2524,7 @@ Partial Class Form87
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage6.Size = New System.Drawing.Size(0, 0)
         Me.TabPage6.TabIndex = 5
-        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Text = ""
         Me.TabPage6.UseVisualStyleBackColor = True
         '
         'TabPage7
@@ -2534,7 +2534,7 @@ Partial Class Form87
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Size = New System.Drawing.Size(0, 0)
         Me.TabPage7.TabIndex = 6
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = ""
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'TextBox1
@@ -2550,7 +2550,7 @@ Partial Class Form87
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 96
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'Label3
         '
@@ -2558,7 +2558,7 @@ Partial Class Form87
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 97
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = ""
         '
         'ComboBox3
         '
@@ -2574,7 +2574,7 @@ Partial Class Form87
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 99
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'ComboBox4
         '
@@ -2673,7 +2673,7 @@ Partial Class Form87
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 113
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'TextBox23
         '
@@ -2688,7 +2688,7 @@ Partial Class Form87
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 115
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'TextBox22
         '
@@ -2703,7 +2703,7 @@ Partial Class Form87
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 117
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'TextBox21
         '
@@ -2718,7 +2718,7 @@ Partial Class Form87
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 119
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'TextBox20
         '
@@ -2733,7 +2733,7 @@ Partial Class Form87
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 121
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'TextBox19
         '
@@ -2748,7 +2748,7 @@ Partial Class Form87
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 123
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'TextBox18
         '
@@ -2763,7 +2763,7 @@ Partial Class Form87
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 125
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'TextBox31
         '
@@ -2778,7 +2778,7 @@ Partial Class Form87
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 127
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'TextBox30
         '
@@ -2793,7 +2793,7 @@ Partial Class Form87
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 129
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'TextBox29
         '
@@ -2808,7 +2808,7 @@ Partial Class Form87
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 131
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'TextBox28
         '
@@ -2823,7 +2823,7 @@ Partial Class Form87
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 133
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'TextBox27
         '
@@ -2838,7 +2838,7 @@ Partial Class Form87
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 135
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'TextBox26
         '
@@ -2853,7 +2853,7 @@ Partial Class Form87
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 137
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'TextBox25
         '
@@ -2868,7 +2868,7 @@ Partial Class Form87
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 139
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'TextBox24
         '
@@ -2883,7 +2883,7 @@ Partial Class Form87
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 141
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'Label37
         '
@@ -2891,7 +2891,7 @@ Partial Class Form87
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 142
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'TextBox32
         '
@@ -2906,7 +2906,7 @@ Partial Class Form87
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 144
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Panel20
         '
@@ -2923,7 +2923,7 @@ Partial Class Form87
         Me.RadioButton27.Name = "RadioButton27"
         Me.RadioButton27.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton27.TabIndex = 0
-        Me.RadioButton27.Text = "RadioButton27"
+        Me.RadioButton27.Text = ""
         '
         'RadioButton28
         '
@@ -2931,7 +2931,7 @@ Partial Class Form87
         Me.RadioButton28.Name = "RadioButton28"
         Me.RadioButton28.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton28.TabIndex = 1
-        Me.RadioButton28.Text = "RadioButton28"
+        Me.RadioButton28.Text = ""
         '
         'Panel21
         '
@@ -2948,7 +2948,7 @@ Partial Class Form87
         Me.RadioButton29.Name = "RadioButton29"
         Me.RadioButton29.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton29.TabIndex = 0
-        Me.RadioButton29.Text = "RadioButton29"
+        Me.RadioButton29.Text = ""
         '
         'RadioButton30
         '
@@ -2956,7 +2956,7 @@ Partial Class Form87
         Me.RadioButton30.Name = "RadioButton30"
         Me.RadioButton30.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton30.TabIndex = 1
-        Me.RadioButton30.Text = "RadioButton30"
+        Me.RadioButton30.Text = ""
         '
         'Panel22
         '
@@ -2973,7 +2973,7 @@ Partial Class Form87
         Me.RadioButton31.Name = "RadioButton31"
         Me.RadioButton31.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton31.TabIndex = 0
-        Me.RadioButton31.Text = "RadioButton31"
+        Me.RadioButton31.Text = ""
         '
         'RadioButton32
         '
@@ -2981,7 +2981,7 @@ Partial Class Form87
         Me.RadioButton32.Name = "RadioButton32"
         Me.RadioButton32.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton32.TabIndex = 1
-        Me.RadioButton32.Text = "RadioButton32"
+        Me.RadioButton32.Text = ""
         '
         'ToolStrip1
         '
@@ -2994,27 +2994,27 @@ Partial Class Form87
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = "ToolStripLabel1"
+        Me.ToolStripLabel1.Text = ""
         '
         'Label10
         '
@@ -3022,7 +3022,7 @@ Partial Class Form87
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 149
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "حذف الصورة"
         '
         'Label135
         '
@@ -3030,7 +3030,7 @@ Partial Class Form87
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
         Me.Label135.TabIndex = 150
-        Me.Label135.Text = "Label135"
+        Me.Label135.Text = "إضافة صورة"
         '
         'Label136
         '
@@ -3038,7 +3038,7 @@ Partial Class Form87
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
         Me.Label136.TabIndex = 151
-        Me.Label136.Text = "Label136"
+        Me.Label136.Text = "حذف الصورة"
         '
         'Label133
         '
@@ -3046,7 +3046,7 @@ Partial Class Form87
         Me.Label133.Name = "Label133"
         Me.Label133.Size = New System.Drawing.Size(120, 20)
         Me.Label133.TabIndex = 152
-        Me.Label133.Text = "Label133"
+        Me.Label133.Text = "إضافة صورة"
         '
         'Label134
         '
@@ -3054,7 +3054,7 @@ Partial Class Form87
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
         Me.Label134.TabIndex = 153
-        Me.Label134.Text = "Label134"
+        Me.Label134.Text = "حذف الصورة"
         '
         'Label131
         '
@@ -3062,7 +3062,7 @@ Partial Class Form87
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
         Me.Label131.TabIndex = 154
-        Me.Label131.Text = "Label131"
+        Me.Label131.Text = "إضافة صورة"
         '
         'Label132
         '
@@ -3070,7 +3070,7 @@ Partial Class Form87
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New System.Drawing.Size(120, 20)
         Me.Label132.TabIndex = 155
-        Me.Label132.Text = "Label132"
+        Me.Label132.Text = "حذف الصورة"
         '
         'Label127
         '
@@ -3078,7 +3078,7 @@ Partial Class Form87
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
         Me.Label127.TabIndex = 156
-        Me.Label127.Text = "Label127"
+        Me.Label127.Text = "إضافة صورة"
         '
         'Label130
         '
@@ -3086,7 +3086,7 @@ Partial Class Form87
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New System.Drawing.Size(120, 20)
         Me.Label130.TabIndex = 157
-        Me.Label130.Text = "Label130"
+        Me.Label130.Text = "حذف الصورة"
         '
         'Label116
         '
@@ -3094,7 +3094,7 @@ Partial Class Form87
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
         Me.Label116.TabIndex = 158
-        Me.Label116.Text = "Label116"
+        Me.Label116.Text = "إضافة صورة"
         '
         'Label117
         '
@@ -3102,7 +3102,7 @@ Partial Class Form87
         Me.Label117.Name = "Label117"
         Me.Label117.Size = New System.Drawing.Size(120, 20)
         Me.Label117.TabIndex = 159
-        Me.Label117.Text = "Label117"
+        Me.Label117.Text = "حذف الصورة"
         '
         'Label114
         '
@@ -3110,7 +3110,7 @@ Partial Class Form87
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(120, 20)
         Me.Label114.TabIndex = 160
-        Me.Label114.Text = "Label114"
+        Me.Label114.Text = "إضافة صورة"
         '
         'Label115
         '
@@ -3118,7 +3118,7 @@ Partial Class Form87
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
         Me.Label115.TabIndex = 161
-        Me.Label115.Text = "Label115"
+        Me.Label115.Text = "حذف الصورة"
         '
         'Label13
         '
@@ -3126,7 +3126,7 @@ Partial Class Form87
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 162
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "إضافة صورة"
         '
         'Label113
         '
@@ -3134,7 +3134,7 @@ Partial Class Form87
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(120, 20)
         Me.Label113.TabIndex = 163
-        Me.Label113.Text = "Label113"
+        Me.Label113.Text = "حذف الصورة"
         '
         'Label11
         '
@@ -3142,7 +3142,7 @@ Partial Class Form87
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 164
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "إضافة صورة"
         '
         'Label12
         '
@@ -3150,7 +3150,7 @@ Partial Class Form87
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 165
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "حذف الصورة"
         '
         'Label126
         '
@@ -3158,7 +3158,7 @@ Partial Class Form87
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 166
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "إضافة صورة"
         '
         'StatusStrip1
         '
@@ -3173,7 +3173,7 @@ Partial Class Form87
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(120, 20)
         Me.Label137.TabIndex = 168
-        Me.Label137.Text = "Label137"
+        Me.Label137.Text = ""
         '
         'Label138
         '
@@ -3181,7 +3181,7 @@ Partial Class Form87
         Me.Label138.Name = "Label138"
         Me.Label138.Size = New System.Drawing.Size(120, 20)
         Me.Label138.TabIndex = 169
-        Me.Label138.Text = "Label138"
+        Me.Label138.Text = ""
         '
         'CheckBox1
         '
@@ -3189,7 +3189,7 @@ Partial Class Form87
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 170
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'Label139
         '
@@ -3197,7 +3197,7 @@ Partial Class Form87
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
         Me.Label139.TabIndex = 171
-        Me.Label139.Text = "Label139"
+        Me.Label139.Text = ""
         '
         'Label140
         '
@@ -3221,7 +3221,7 @@ Partial Class Form87
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(120, 20)
         Me.Label142.TabIndex = 174
-        Me.Label142.Text = "Label142"
+        Me.Label142.Text = ""
         '
         'Label144
         '
@@ -3229,7 +3229,7 @@ Partial Class Form87
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(120, 20)
         Me.Label144.TabIndex = 175
-        Me.Label144.Text = "Label144"
+        Me.Label144.Text = ""
         '
         'Label143
         '
@@ -3237,7 +3237,7 @@ Partial Class Form87
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New System.Drawing.Size(120, 20)
         Me.Label143.TabIndex = 176
-        Me.Label143.Text = "Label143"
+        Me.Label143.Text = ""
         '
         'Label146
         '

@@ -314,7 +314,7 @@ Partial Class Form89
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 2
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'TextBox59
         '
@@ -329,7 +329,7 @@ Partial Class Form89
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 4
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'TextBox60
         '
@@ -344,7 +344,7 @@ Partial Class Form89
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 6
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'TextBox61
         '
@@ -359,7 +359,7 @@ Partial Class Form89
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 8
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'TextBox62
         '
@@ -374,7 +374,7 @@ Partial Class Form89
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 10
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'TextBox63
         '
@@ -389,7 +389,7 @@ Partial Class Form89
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 12
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = ""
         '
         'TextBox64
         '
@@ -404,7 +404,7 @@ Partial Class Form89
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 14
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'TextBox65
         '
@@ -419,7 +419,7 @@ Partial Class Form89
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 16
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = ""
         '
         'TextBox66
         '
@@ -441,7 +441,7 @@ Partial Class Form89
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 19
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         '
         'Label72
         '
@@ -449,7 +449,7 @@ Partial Class Form89
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 20
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = ""
         '
         'TextBox68
         '
@@ -464,7 +464,7 @@ Partial Class Form89
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 22
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = ""
         '
         'Label74
         '
@@ -472,7 +472,7 @@ Partial Class Form89
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 23
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = ""
         '
         'TextBox69
         '
@@ -487,7 +487,7 @@ Partial Class Form89
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 25
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = ""
         '
         'TextBox71
         '
@@ -502,7 +502,7 @@ Partial Class Form89
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 27
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'TextBox70
         '
@@ -517,7 +517,7 @@ Partial Class Form89
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 29
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'TextBox72
         '
@@ -532,7 +532,7 @@ Partial Class Form89
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 31
-        Me.Label78.Text = "Label78"
+        Me.Label78.Text = ""
         '
         'TextBox20
         '
@@ -669,7 +669,7 @@ Partial Class Form89
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 50
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'TextBox21
         '
@@ -684,7 +684,7 @@ Partial Class Form89
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 52
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'TextBox19
         '
@@ -699,7 +699,7 @@ Partial Class Form89
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 54
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'TextBox27
         '
@@ -728,7 +728,7 @@ Partial Class Form89
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 58
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'Label32
         '
@@ -736,7 +736,7 @@ Partial Class Form89
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 59
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label31
         '
@@ -744,7 +744,7 @@ Partial Class Form89
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 60
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'TextBox30
         '
@@ -759,7 +759,7 @@ Partial Class Form89
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 62
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'TextBox28
         '
@@ -774,7 +774,7 @@ Partial Class Form89
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 64
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'TextBox29
         '
@@ -789,7 +789,7 @@ Partial Class Form89
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 66
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = ""
         '
         'TextBox31
         '
@@ -804,7 +804,7 @@ Partial Class Form89
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 68
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'TextBox32
         '
@@ -819,7 +819,7 @@ Partial Class Form89
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 70
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'Label38
         '
@@ -827,7 +827,7 @@ Partial Class Form89
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 71
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'TextBox33
         '
@@ -842,7 +842,7 @@ Partial Class Form89
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 73
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'TextBox34
         '
@@ -857,7 +857,7 @@ Partial Class Form89
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 75
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'TextBox35
         '
@@ -879,7 +879,7 @@ Partial Class Form89
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 78
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label43
         '
@@ -887,7 +887,7 @@ Partial Class Form89
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 79
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'DateTimePicker2
         '
@@ -909,7 +909,7 @@ Partial Class Form89
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 82
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = ""
         '
         'GroupBox1
         '
@@ -917,7 +917,7 @@ Partial Class Form89
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox1.TabIndex = 83
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         '
         'TabControl2
         '
@@ -937,7 +937,7 @@ Partial Class Form89
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage6.Size = New System.Drawing.Size(0, 0)
         Me.TabPage6.TabIndex = 0
-        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Text = ""
         Me.TabPage6.UseVisualStyleBackColor = True
         '
         'TabPage7
@@ -947,7 +947,7 @@ Partial Class Form89
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Size = New System.Drawing.Size(0, 0)
         Me.TabPage7.TabIndex = 1
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = ""
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'TabPage8
@@ -957,7 +957,7 @@ Partial Class Form89
         Me.TabPage8.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage8.Size = New System.Drawing.Size(0, 0)
         Me.TabPage8.TabIndex = 2
-        Me.TabPage8.Text = "TabPage8"
+        Me.TabPage8.Text = ""
         Me.TabPage8.UseVisualStyleBackColor = True
         '
         'TabPage9
@@ -967,7 +967,7 @@ Partial Class Form89
         Me.TabPage9.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage9.Size = New System.Drawing.Size(0, 0)
         Me.TabPage9.TabIndex = 3
-        Me.TabPage9.Text = "TabPage9"
+        Me.TabPage9.Text = ""
         Me.TabPage9.UseVisualStyleBackColor = True
         '
         'TextBox40
@@ -983,7 +983,7 @@ Partial Class Form89
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 86
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'TextBox39
         '
@@ -998,7 +998,7 @@ Partial Class Form89
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 88
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'TextBox38
         '
@@ -1013,7 +1013,7 @@ Partial Class Form89
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 90
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'TextBox41
         '
@@ -1028,7 +1028,7 @@ Partial Class Form89
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 92
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = ""
         '
         'TextBox42
         '
@@ -1050,7 +1050,7 @@ Partial Class Form89
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 95
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -1058,7 +1058,7 @@ Partial Class Form89
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 96
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'TextBox43
         '
@@ -1080,7 +1080,7 @@ Partial Class Form89
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 99
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = ""
         '
         'Label52
         '
@@ -1088,7 +1088,7 @@ Partial Class Form89
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 100
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'TextBox46
         '
@@ -1103,7 +1103,7 @@ Partial Class Form89
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 102
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'TextBox47
         '
@@ -1118,7 +1118,7 @@ Partial Class Form89
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 104
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'TextBox48
         '
@@ -1133,7 +1133,7 @@ Partial Class Form89
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 106
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'TextBox49
         '
@@ -1148,7 +1148,7 @@ Partial Class Form89
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 108
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'TextBox50
         '
@@ -1163,7 +1163,7 @@ Partial Class Form89
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 110
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'TextBox51
         '
@@ -1178,7 +1178,7 @@ Partial Class Form89
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 112
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = ""
         '
         'TextBox53
         '
@@ -1193,7 +1193,7 @@ Partial Class Form89
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 114
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'TextBox54
         '
@@ -1215,7 +1215,7 @@ Partial Class Form89
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 117
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = ""
         '
         'Label61
         '
@@ -1223,7 +1223,7 @@ Partial Class Form89
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 118
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'TextBox56
         '
@@ -1252,7 +1252,7 @@ Partial Class Form89
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 122
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'Label40
         '
@@ -1260,7 +1260,7 @@ Partial Class Form89
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 123
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = "عرض الحسابات"
         '
         'TextBox13
         '
@@ -1428,7 +1428,7 @@ Partial Class Form89
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Size = New System.Drawing.Size(0, 0)
         Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = "TabPage1"
+        Me.TabPage1.Text = ""
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'TabPage4
@@ -1438,7 +1438,7 @@ Partial Class Form89
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage4.Size = New System.Drawing.Size(0, 0)
         Me.TabPage4.TabIndex = 1
-        Me.TabPage4.Text = "TabPage4"
+        Me.TabPage4.Text = ""
         Me.TabPage4.UseVisualStyleBackColor = True
         '
         'ToolStrip1
@@ -1452,7 +1452,7 @@ Partial Class Form89
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripTextBox1
         '
@@ -1462,22 +1462,22 @@ Partial Class Form89
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "ToolStripLabel3"
+        Me.ToolStripLabel3.Text = ""
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = "ToolStripLabel5"
+        Me.ToolStripLabel5.Text = ""
         '
         'ToolStrip2
         '
@@ -1490,32 +1490,32 @@ Partial Class Form89
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "إغلاق"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "حذف"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "ToolStripButton6"
+        Me.ToolStripButton6.Text = "الأول"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "ToolStripButton7"
+        Me.ToolStripButton7.Text = "السابق"
         '
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "ToolStripButton8"
+        Me.ToolStripButton8.Text = "التالي"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "ToolStripButton9"
+        Me.ToolStripButton9.Text = "الأخير"
         '
         'Label126
         '
@@ -1523,7 +1523,7 @@ Partial Class Form89
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 148
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "إضافة صورة"
         '
         'Label26
         '
@@ -1531,7 +1531,7 @@ Partial Class Form89
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 149
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "حذف الصورة"
         '
         'Label24
         '
@@ -1539,7 +1539,7 @@ Partial Class Form89
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 150
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "إضافة صورة"
         '
         'Label25
         '
@@ -1547,7 +1547,7 @@ Partial Class Form89
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 151
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "عرض"
         '
         'Label22
         '
@@ -1555,7 +1555,7 @@ Partial Class Form89
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 152
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = "إضافة صورة"
         '
         'Label23
         '
@@ -1563,7 +1563,7 @@ Partial Class Form89
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 153
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "حذف الصورة"
         '
         'Label115
         '
@@ -1571,7 +1571,7 @@ Partial Class Form89
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
         Me.Label115.TabIndex = 154
-        Me.Label115.Text = "Label115"
+        Me.Label115.Text = "حذف الصورة"
         '
         'Label114
         '
@@ -1579,7 +1579,7 @@ Partial Class Form89
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(120, 20)
         Me.Label114.TabIndex = 155
-        Me.Label114.Text = "Label114"
+        Me.Label114.Text = "إضافة صورة"
         '
         'Label116
         '
@@ -1587,7 +1587,7 @@ Partial Class Form89
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
         Me.Label116.TabIndex = 156
-        Me.Label116.Text = "Label116"
+        Me.Label116.Text = "إضافة صورة"
         '
         'Label21
         '
@@ -1595,7 +1595,7 @@ Partial Class Form89
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 157
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "حذف الصورة"
         '
         'Label127
         '
@@ -1603,7 +1603,7 @@ Partial Class Form89
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
         Me.Label127.TabIndex = 158
-        Me.Label127.Text = "Label127"
+        Me.Label127.Text = "إضافة صورة"
         '
         'Label130
         '
@@ -1611,7 +1611,7 @@ Partial Class Form89
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New System.Drawing.Size(120, 20)
         Me.Label130.TabIndex = 159
-        Me.Label130.Text = "Label130"
+        Me.Label130.Text = "حذف الصورة"
         '
         'Label131
         '
@@ -1619,7 +1619,7 @@ Partial Class Form89
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
         Me.Label131.TabIndex = 160
-        Me.Label131.Text = "Label131"
+        Me.Label131.Text = "إضافة صورة"
         '
         'Label132
         '
@@ -1627,7 +1627,7 @@ Partial Class Form89
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New System.Drawing.Size(120, 20)
         Me.Label132.TabIndex = 161
-        Me.Label132.Text = "Label132"
+        Me.Label132.Text = "حذف الصورة"
         '
         'Label134
         '
@@ -1635,7 +1635,7 @@ Partial Class Form89
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
         Me.Label134.TabIndex = 162
-        Me.Label134.Text = "Label134"
+        Me.Label134.Text = "حذف الصورة"
         '
         'Label133
         '
@@ -1643,7 +1643,7 @@ Partial Class Form89
         Me.Label133.Name = "Label133"
         Me.Label133.Size = New System.Drawing.Size(120, 20)
         Me.Label133.TabIndex = 163
-        Me.Label133.Text = "Label133"
+        Me.Label133.Text = "إضافة صورة"
         '
         'Label135
         '
@@ -1651,7 +1651,7 @@ Partial Class Form89
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
         Me.Label135.TabIndex = 164
-        Me.Label135.Text = "Label135"
+        Me.Label135.Text = "إضافة صورة"
         '
         'Label136
         '
@@ -1659,7 +1659,7 @@ Partial Class Form89
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
         Me.Label136.TabIndex = 165
-        Me.Label136.Text = "Label136"
+        Me.Label136.Text = "حذف الصورة"
         '
         'OpenFileDialog1
         '

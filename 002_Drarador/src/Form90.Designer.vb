@@ -258,7 +258,7 @@ Partial Class Form90
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 0
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -266,7 +266,7 @@ Partial Class Form90
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 1
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -274,7 +274,7 @@ Partial Class Form90
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 2
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -282,7 +282,7 @@ Partial Class Form90
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 3
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = "إضافة"
         '
         'Button15
         '
@@ -290,7 +290,7 @@ Partial Class Form90
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 4
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = "الحسابات"
         '
         'Button16
         '
@@ -298,7 +298,7 @@ Partial Class Form90
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 5
-        Me.Button16.Text = "Button16"
+        Me.Button16.Text = "مسح"
         '
         'Button17
         '
@@ -306,7 +306,7 @@ Partial Class Form90
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 6
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = "إغلاق"
         '
         'Button18
         '
@@ -314,7 +314,7 @@ Partial Class Form90
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 7
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = "تنفيذ"
         '
         'ProgressBar1
         '
@@ -329,7 +329,7 @@ Partial Class Form90
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 9
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -338,7 +338,7 @@ Partial Class Form90
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 10
-        Me.Label77.Text = "Label77"
+        Me.Label77.Text = ""
         '
         'Label75
         '
@@ -346,7 +346,7 @@ Partial Class Form90
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 11
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
@@ -354,7 +354,7 @@ Partial Class Form90
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 12
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = "خيارات الفواتير"
         '
         'Label76
         '
@@ -362,7 +362,7 @@ Partial Class Form90
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 13
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = ""
         '
         'DomainUpDown1
         '
@@ -378,7 +378,7 @@ Partial Class Form90
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 15
-        Me.Label207.Text = "Label207"
+        Me.Label207.Text = "إخفاء القائمة"
         '
         'Label78
         '
@@ -386,7 +386,7 @@ Partial Class Form90
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 16
-        Me.Label78.Text = "Label78"
+        Me.Label78.Text = "إخفاء القائمة"
         '
         'Label79
         '
@@ -394,7 +394,7 @@ Partial Class Form90
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 17
-        Me.Label79.Text = "Label79"
+        Me.Label79.Text = "إخفاء القائمة"
         '
         'GroupBox11
         '
@@ -402,7 +402,7 @@ Partial Class Form90
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 18
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -411,7 +411,7 @@ Partial Class Form90
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 19
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'Label81
         '
@@ -419,7 +419,7 @@ Partial Class Form90
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 20
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Button20
         '
@@ -427,7 +427,7 @@ Partial Class Form90
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 21
-        Me.Button20.Text = "Button20"
+        Me.Button20.Text = "إغلاق"
         '
         'Label82
         '
@@ -435,7 +435,7 @@ Partial Class Form90
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 22
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = ""
         '
         'GroupBox12
         '
@@ -443,7 +443,7 @@ Partial Class Form90
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 23
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -452,7 +452,7 @@ Partial Class Form90
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 24
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -460,7 +460,7 @@ Partial Class Form90
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 25
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = "إغلاق"
         '
         'Label87
         '
@@ -468,7 +468,7 @@ Partial Class Form90
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 26
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = ""
         '
         'Label86
         '
@@ -476,7 +476,7 @@ Partial Class Form90
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 27
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = ""
         '
         'Button21
         '
@@ -484,7 +484,7 @@ Partial Class Form90
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 28
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = "إضافة"
         '
         'Button22
         '
@@ -492,7 +492,7 @@ Partial Class Form90
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 29
-        Me.Button22.Text = "Button22"
+        Me.Button22.Text = "إغلاق"
         '
         'Label83
         '
@@ -500,7 +500,7 @@ Partial Class Form90
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 30
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "إخفاء القائمة"
         '
         'CheckBox1
         '
@@ -508,7 +508,7 @@ Partial Class Form90
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 31
-        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.Text = ""
         '
         'DateTimePicker2
         '
@@ -532,7 +532,7 @@ Partial Class Form90
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 34
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = ""
         '
         'TextBox8
         '
@@ -547,7 +547,7 @@ Partial Class Form90
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 36
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'GroupBox23
         '
@@ -556,7 +556,7 @@ Partial Class Form90
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 37
-        Me.GroupBox23.Text = "GroupBox23"
+        Me.GroupBox23.Text = ""
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -565,7 +565,7 @@ Partial Class Form90
         Me.Button52.Name = "Button52"
         Me.Button52.Size = New System.Drawing.Size(100, 26)
         Me.Button52.TabIndex = 0
-        Me.Button52.Text = "Button52"
+        Me.Button52.Text = "إغلاق"
         '
         'Button51
         '
@@ -573,7 +573,7 @@ Partial Class Form90
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 38
-        Me.Button51.Text = "Button51"
+        Me.Button51.Text = ""
         '
         'Label218
         '
@@ -581,7 +581,7 @@ Partial Class Form90
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 39
-        Me.Label218.Text = "Label218"
+        Me.Label218.Text = ""
         '
         'Label186
         '
@@ -589,7 +589,7 @@ Partial Class Form90
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 40
-        Me.Label186.Text = "Label186"
+        Me.Label186.Text = ""
         '
         'Label185
         '
@@ -597,7 +597,7 @@ Partial Class Form90
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 41
-        Me.Label185.Text = "Label185"
+        Me.Label185.Text = ""
         '
         'Label191
         '
@@ -605,7 +605,7 @@ Partial Class Form90
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 42
-        Me.Label191.Text = "Label191"
+        Me.Label191.Text = ""
         '
         'ComboBox19
         '
@@ -627,7 +627,7 @@ Partial Class Form90
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 45
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = ""
         '
         'ComboBox3
         '
@@ -642,7 +642,7 @@ Partial Class Form90
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 47
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = ""
         '
         'TextBox9
         '
@@ -657,7 +657,7 @@ Partial Class Form90
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 49
-        Me.Label92.Text = "Label92"
+        Me.Label92.Text = ""
         '
         'Label89
         '
@@ -665,7 +665,7 @@ Partial Class Form90
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 50
-        Me.Label89.Text = "Label89"
+        Me.Label89.Text = ""
         '
         'Label91
         '
@@ -673,7 +673,7 @@ Partial Class Form90
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 51
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = ""
         '
         'TextBox7
         '
@@ -702,7 +702,7 @@ Partial Class Form90
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 55
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'Label94
         '
@@ -710,7 +710,7 @@ Partial Class Form90
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 56
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = ""
         '
         'ComboBox2
         '
@@ -725,7 +725,7 @@ Partial Class Form90
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 58
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = ""
         '
         'Label96
         '
@@ -733,7 +733,7 @@ Partial Class Form90
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 59
-        Me.Label96.Text = "Label96"
+        Me.Label96.Text = ""
         '
         'Label97
         '
@@ -741,7 +741,7 @@ Partial Class Form90
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 60
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = ""
         '
         'Label98
         '
@@ -749,7 +749,7 @@ Partial Class Form90
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
         Me.Label98.TabIndex = 61
-        Me.Label98.Text = "Label98"
+        Me.Label98.Text = ""
         '
         'TextBox2
         '
@@ -771,7 +771,7 @@ Partial Class Form90
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 64
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "الأخير"
         '
         'Label15
         '
@@ -779,7 +779,7 @@ Partial Class Form90
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 65
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = "السابق"
         '
         'Label14
         '
@@ -787,7 +787,7 @@ Partial Class Form90
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 66
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = "التالي"
         '
         'Label13
         '
@@ -795,7 +795,7 @@ Partial Class Form90
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 67
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "الأول"
         '
         'Label12
         '
@@ -835,7 +835,7 @@ Partial Class Form90
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 72
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = "إخفاء القائمة"
         '
         'Label7
         '
@@ -843,7 +843,7 @@ Partial Class Form90
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 73
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'Label6
         '
@@ -851,7 +851,7 @@ Partial Class Form90
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 74
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'Label5
         '
@@ -859,7 +859,7 @@ Partial Class Form90
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 75
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = "إخفاء القائمة"
         '
         'Label4
         '
@@ -867,7 +867,7 @@ Partial Class Form90
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 76
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "إخفاء القائمة"
         '
         'Label3
         '
@@ -875,7 +875,7 @@ Partial Class Form90
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 77
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'DataGrid1
         '
@@ -913,7 +913,7 @@ Partial Class Form90
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 82
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = ""
         '
         'Label27
         '
@@ -921,7 +921,7 @@ Partial Class Form90
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 83
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "حفظ"
         '
         'Label26
         '
@@ -929,7 +929,7 @@ Partial Class Form90
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 84
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "جديد"
         '
         'Label25
         '
@@ -937,7 +937,7 @@ Partial Class Form90
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 85
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "حفظ التعديلات"
         '
         'Label24
         '
@@ -945,7 +945,7 @@ Partial Class Form90
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 86
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "حذف"
         '
         'Label21
         '
@@ -953,7 +953,7 @@ Partial Class Form90
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 87
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = "حفظ"
         '
         'Label22
         '
@@ -961,7 +961,7 @@ Partial Class Form90
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 88
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'ListBox2
         '
@@ -978,7 +978,7 @@ Partial Class Form90
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 90
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -995,7 +995,7 @@ Partial Class Form90
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 91
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "إغلاق"
         '
         'Label29
         '
@@ -1003,7 +1003,7 @@ Partial Class Form90
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 92
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "تنفيذ"
         '
         'GroupBox2
         '
@@ -1012,7 +1012,7 @@ Partial Class Form90
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox2.TabIndex = 93
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -1043,7 +1043,7 @@ Partial Class Form90
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 96
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "مسح"
         '
         'Label35
         '
@@ -1051,7 +1051,7 @@ Partial Class Form90
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 97
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "الحسابات"
         '
         'Label34
         '
@@ -1059,7 +1059,7 @@ Partial Class Form90
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 98
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إخفاء القائمة"
         '
         'TextBox5
         '
@@ -1074,7 +1074,7 @@ Partial Class Form90
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 100
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "إخفاء القائمة"
         '
         'Label32
         '
@@ -1082,7 +1082,7 @@ Partial Class Form90
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 101
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = "إخفاء القائمة"
         '
         'TextBox6
         '
@@ -1097,7 +1097,7 @@ Partial Class Form90
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 103
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "إخفاء القائمة"
         '
         'GroupBox3
         '
@@ -1108,7 +1108,7 @@ Partial Class Form90
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 104
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1124,7 +1124,7 @@ Partial Class Form90
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 1
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = "إضافة"
         '
         'ListBox1
         '
@@ -1139,7 +1139,7 @@ Partial Class Form90
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 105
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = "إغلاق"
         '
         'Label42
         '
@@ -1147,7 +1147,7 @@ Partial Class Form90
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 106
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "اختيار"
         '
         'MainMenu1
         '
@@ -1156,47 +1156,47 @@ Partial Class Form90
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = "MenuItem8"
+        Me.MenuItem8.Text = "طباعة"
         '
         'MenuItem9
         '
         Me.MenuItem9.Index = 1
-        Me.MenuItem9.Text = "MenuItem9"
+        Me.MenuItem9.Text = "تجاهل وتعديل"
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 2
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'MenuItem2
         '
         Me.MenuItem2.Index = 3
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = ""
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 4
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = ""
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 5
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = ""
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 6
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = ""
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 7
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = ""
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 8
-        Me.MenuItem7.Text = "MenuItem7"
+        Me.MenuItem7.Text = ""
         '
         'Label37
         '
@@ -1204,7 +1204,7 @@ Partial Class Form90
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 107
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "طباعة"
         '
         'Label38
         '
@@ -1212,7 +1212,7 @@ Partial Class Form90
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 108
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'Label1
         '
@@ -1220,7 +1220,7 @@ Partial Class Form90
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 109
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = ""
         '
         'GroupBox4
         '
@@ -1228,7 +1228,7 @@ Partial Class Form90
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox4.TabIndex = 110
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         '
         'Label23
         '
@@ -1236,7 +1236,7 @@ Partial Class Form90
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 111
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = "إغلاق"
         '
         'Label39
         '
@@ -1244,7 +1244,7 @@ Partial Class Form90
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 112
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'Label40
         '
@@ -1252,7 +1252,7 @@ Partial Class Form90
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 113
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Label44
         '
@@ -1260,7 +1260,7 @@ Partial Class Form90
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 114
-        Me.Label44.Text = "Label44"
+        Me.Label44.Text = "إخفاء القائمة"
         '
         'Label45
         '
@@ -1268,7 +1268,7 @@ Partial Class Form90
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 115
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label46
         '
@@ -1276,7 +1276,7 @@ Partial Class Form90
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 116
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = "إخفاء القائمة"
         '
         'Label47
         '
@@ -1284,7 +1284,7 @@ Partial Class Form90
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 117
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'GroupBox5
         '
@@ -1293,7 +1293,7 @@ Partial Class Form90
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 118
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label49
@@ -1310,7 +1310,7 @@ Partial Class Form90
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 119
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "إغلاق"
         '
         'Label50
         '
@@ -1318,7 +1318,7 @@ Partial Class Form90
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 120
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'GroupBox6
         '
@@ -1326,7 +1326,7 @@ Partial Class Form90
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 121
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'Label2
@@ -1335,7 +1335,7 @@ Partial Class Form90
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 122
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "متابعة"
         '
         'Label51
         '
@@ -1343,7 +1343,7 @@ Partial Class Form90
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 123
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "تجاهل"
         '
         'Label52
         '
@@ -1351,7 +1351,7 @@ Partial Class Form90
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 124
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -1359,7 +1359,7 @@ Partial Class Form90
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 125
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'GroupBox7
         '
@@ -1367,7 +1367,7 @@ Partial Class Form90
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 126
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -1376,7 +1376,7 @@ Partial Class Form90
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 127
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = "إغلاق"
         '
         'Label55
         '
@@ -1384,7 +1384,7 @@ Partial Class Form90
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 128
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = "عرض الحسابات"
         '
         'Label56
         '
@@ -1392,7 +1392,7 @@ Partial Class Form90
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 129
-        Me.Label56.Text = "Label56"
+        Me.Label56.Text = ""
         '
         'Label57
         '
@@ -1400,7 +1400,7 @@ Partial Class Form90
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 130
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label58
         '
@@ -1408,7 +1408,7 @@ Partial Class Form90
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 131
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إلغاء"
         '
         'ListBox4
         '
@@ -1430,7 +1430,7 @@ Partial Class Form90
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 134
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'Label59
@@ -1439,7 +1439,7 @@ Partial Class Form90
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 135
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = "إغلاق"
         '
         'Label60
         '
@@ -1447,7 +1447,7 @@ Partial Class Form90
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 136
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "إلغاء"
         '
         'Label61
         '
@@ -1455,7 +1455,7 @@ Partial Class Form90
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 137
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label62
         '
@@ -1463,7 +1463,7 @@ Partial Class Form90
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 138
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = ""
         '
         'ListBox6
         '
@@ -1485,7 +1485,7 @@ Partial Class Form90
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 141
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label72
@@ -1494,7 +1494,7 @@ Partial Class Form90
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 142
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = "إغلاق"
         '
         'Label68
         '
@@ -1534,7 +1534,7 @@ Partial Class Form90
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 147
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -1542,7 +1542,7 @@ Partial Class Form90
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 148
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'Label65
         '
@@ -1550,7 +1550,7 @@ Partial Class Form90
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 149
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label64
         '
@@ -1558,7 +1558,7 @@ Partial Class Form90
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 150
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label63
         '
@@ -1566,7 +1566,7 @@ Partial Class Form90
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 151
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = ""
         '
         'Label73
         '
@@ -1597,7 +1597,7 @@ Partial Class Form90
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 155
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = ""
         '
         'Button2
         '
@@ -1605,7 +1605,7 @@ Partial Class Form90
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 156
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "إغلاق"
         '
         'Button3
         '
@@ -1613,7 +1613,7 @@ Partial Class Form90
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 157
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "إلغاء"
         '
         'Button4
         '
@@ -1621,7 +1621,7 @@ Partial Class Form90
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 158
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "إغلاق"
         '
         'Button5
         '
@@ -1629,7 +1629,7 @@ Partial Class Form90
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 159
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "عرض الحسابات"
         '
         'Button6
         '
@@ -1637,7 +1637,7 @@ Partial Class Form90
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 160
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -1645,7 +1645,7 @@ Partial Class Form90
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 161
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "إلغاء"
         '
         'Button8
         '
@@ -1653,7 +1653,7 @@ Partial Class Form90
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 162
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "تجاهل"
         '
         'Button9
         '
@@ -1661,7 +1661,7 @@ Partial Class Form90
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 163
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "متابعة"
         '
         'Button10
         '
@@ -1669,7 +1669,7 @@ Partial Class Form90
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 164
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "إغلاق"
         '
         'MenuStrip1
         '
@@ -1682,27 +1682,27 @@ Partial Class Form90
         'ToolStripMenuItem03
         '
         Me.ToolStripMenuItem03.Name = "ToolStripMenuItem03"
-        Me.ToolStripMenuItem03.Text = "ToolStripMenuItem03"
+        Me.ToolStripMenuItem03.Text = ""
         '
         'ToolStripMenuItem02
         '
         Me.ToolStripMenuItem02.Name = "ToolStripMenuItem02"
-        Me.ToolStripMenuItem02.Text = "ToolStripMenuItem02"
+        Me.ToolStripMenuItem02.Text = ""
         '
         'ToolStripMenuItem01
         '
         Me.ToolStripMenuItem01.Name = "ToolStripMenuItem01"
-        Me.ToolStripMenuItem01.Text = "ToolStripMenuItem01"
+        Me.ToolStripMenuItem01.Text = ""
         '
         'ToolStripMenuItem04
         '
         Me.ToolStripMenuItem04.Name = "ToolStripMenuItem04"
-        Me.ToolStripMenuItem04.Text = "ToolStripMenuItem04"
+        Me.ToolStripMenuItem04.Text = ""
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Text = "طباعة"
         '
         'ComboBox6
         '
