@@ -346,7 +346,7 @@ Partial Class Form56
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 0
-        Me.Button10.Text = "Button10"
+        Me.Button10.Text = "عرض الحسابات"
         '
         'DataGrid6
         '
@@ -369,7 +369,7 @@ Partial Class Form56
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(120, 20)
         Me.Label102.TabIndex = 3
-        Me.Label102.Text = "Label102"
+        Me.Label102.Text = ""
         '
         'Label99
         '
@@ -377,7 +377,7 @@ Partial Class Form56
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
         Me.Label99.TabIndex = 4
-        Me.Label99.Text = "Label99"
+        Me.Label99.Text = ""
         '
         'Label103
         '
@@ -385,7 +385,7 @@ Partial Class Form56
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 5
-        Me.Label103.Text = "Label103"
+        Me.Label103.Text = ""
         '
         'GroupBox11
         '
@@ -393,7 +393,7 @@ Partial Class Form56
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 6
-        Me.GroupBox11.Text = "GroupBox11"
+        Me.GroupBox11.Text = ""
         Me.GroupBox11.Visible = False
         '
         'Label108
@@ -402,7 +402,7 @@ Partial Class Form56
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New System.Drawing.Size(120, 20)
         Me.Label108.TabIndex = 7
-        Me.Label108.Text = "Label108"
+        Me.Label108.Text = ""
         '
         'DataGrid3
         '
@@ -417,7 +417,7 @@ Partial Class Form56
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 9
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'Label106
         '
@@ -441,7 +441,7 @@ Partial Class Form56
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 12
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = ""
         '
         'Label109
         '
@@ -457,7 +457,7 @@ Partial Class Form56
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 14
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'Label20
         '
@@ -473,7 +473,7 @@ Partial Class Form56
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
         Me.Label105.TabIndex = 16
-        Me.Label105.Text = "Label105"
+        Me.Label105.Text = ""
         '
         'Label107
         '
@@ -481,7 +481,7 @@ Partial Class Form56
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 17
-        Me.Label107.Text = "Label107"
+        Me.Label107.Text = ""
         '
         'GroupBox13
         '
@@ -489,7 +489,7 @@ Partial Class Form56
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox13.TabIndex = 18
-        Me.GroupBox13.Text = "GroupBox13"
+        Me.GroupBox13.Text = ""
         Me.GroupBox13.Visible = False
         '
         'Label110
@@ -498,7 +498,7 @@ Partial Class Form56
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(120, 20)
         Me.Label110.TabIndex = 19
-        Me.Label110.Text = "Label110"
+        Me.Label110.Text = ""
         '
         'Label111
         '
@@ -506,7 +506,7 @@ Partial Class Form56
         Me.Label111.Name = "Label111"
         Me.Label111.Size = New System.Drawing.Size(120, 20)
         Me.Label111.TabIndex = 20
-        Me.Label111.Text = "Label111"
+        Me.Label111.Text = ""
         '
         'Label112
         '
@@ -514,7 +514,7 @@ Partial Class Form56
         Me.Label112.Name = "Label112"
         Me.Label112.Size = New System.Drawing.Size(120, 20)
         Me.Label112.TabIndex = 21
-        Me.Label112.Text = "Label112"
+        Me.Label112.Text = ""
         '
         'Label113
         '
@@ -522,7 +522,7 @@ Partial Class Form56
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(120, 20)
         Me.Label113.TabIndex = 22
-        Me.Label113.Text = "Label113"
+        Me.Label113.Text = ""
         '
         'Label114
         '
@@ -572,7 +572,7 @@ Partial Class Form56
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox14.TabIndex = 28
-        Me.GroupBox14.Text = "GroupBox14"
+        Me.GroupBox14.Text = ""
         Me.GroupBox14.Visible = False
         '
         'TextBox11
@@ -596,7 +596,7 @@ Partial Class Form56
         Me.Label119.Name = "Label119"
         Me.Label119.Size = New System.Drawing.Size(120, 20)
         Me.Label119.TabIndex = 29
-        Me.Label119.Text = "Label119"
+        Me.Label119.Text = "إغلاق"
         '
         'Label120
         '
@@ -604,7 +604,7 @@ Partial Class Form56
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 30
-        Me.Label120.Text = "Label120"
+        Me.Label120.Text = "اختيار"
         '
         'Label121
         '
@@ -612,7 +612,7 @@ Partial Class Form56
         Me.Label121.Name = "Label121"
         Me.Label121.Size = New System.Drawing.Size(120, 20)
         Me.Label121.TabIndex = 31
-        Me.Label121.Text = "Label121"
+        Me.Label121.Text = ""
         '
         'Button11
         '
@@ -620,7 +620,7 @@ Partial Class Form56
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 32
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = ""
         '
         'Button12
         '
@@ -628,7 +628,7 @@ Partial Class Form56
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 33
-        Me.Button12.Text = "Button12"
+        Me.Button12.Text = ""
         '
         'ComboBox1
         '
@@ -650,7 +650,7 @@ Partial Class Form56
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 36
-        Me.CheckBox2.Text = "CheckBox2"
+        Me.CheckBox2.Text = ""
         '
         'GroupBox8
         '
@@ -660,7 +660,7 @@ Partial Class Form56
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox8.TabIndex = 37
-        Me.GroupBox8.Text = "GroupBox8"
+        Me.GroupBox8.Text = ""
         Me.GroupBox8.Visible = False
         '
         'TextBox10
@@ -684,7 +684,7 @@ Partial Class Form56
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 38
-        Me.Label81.Text = "Label81"
+        Me.Label81.Text = "إغلاق"
         '
         'Label84
         '
@@ -692,7 +692,7 @@ Partial Class Form56
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 39
-        Me.Label84.Text = "Label84"
+        Me.Label84.Text = "اختيار"
         '
         'Label85
         '
@@ -700,7 +700,7 @@ Partial Class Form56
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 40
-        Me.Label85.Text = "Label85"
+        Me.Label85.Text = ""
         '
         'Button2
         '
@@ -708,7 +708,7 @@ Partial Class Form56
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 41
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = ""
         '
         'Button1
         '
@@ -716,7 +716,7 @@ Partial Class Form56
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 42
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = ""
         '
         'ComboBox4
         '
@@ -746,7 +746,7 @@ Partial Class Form56
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 46
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'DataGrid1
         '
@@ -761,7 +761,7 @@ Partial Class Form56
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 48
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label9
         '
@@ -777,7 +777,7 @@ Partial Class Form56
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 50
-        Me.GroupBox12.Text = "GroupBox12"
+        Me.GroupBox12.Text = ""
         Me.GroupBox12.Visible = False
         '
         'TextBox4
@@ -801,7 +801,7 @@ Partial Class Form56
         Me.GroupBox16.Name = "GroupBox16"
         Me.GroupBox16.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox16.TabIndex = 53
-        Me.GroupBox16.Text = "GroupBox16"
+        Me.GroupBox16.Text = ""
         '
         'Label128
         '
@@ -809,7 +809,7 @@ Partial Class Form56
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New System.Drawing.Size(120, 20)
         Me.Label128.TabIndex = 54
-        Me.Label128.Text = "Label128"
+        Me.Label128.Text = ""
         '
         'Label129
         '
@@ -817,7 +817,7 @@ Partial Class Form56
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New System.Drawing.Size(120, 20)
         Me.Label129.TabIndex = 55
-        Me.Label129.Text = "Label129"
+        Me.Label129.Text = ""
         '
         'Label130
         '
@@ -833,7 +833,7 @@ Partial Class Form56
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
         Me.Label131.TabIndex = 57
-        Me.Label131.Text = "Label131"
+        Me.Label131.Text = ""
         '
         'Label132
         '
@@ -864,7 +864,7 @@ Partial Class Form56
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
         Me.Label136.TabIndex = 61
-        Me.Label136.Text = "Label136"
+        Me.Label136.Text = ""
         '
         'TextBox14
         '
@@ -887,7 +887,7 @@ Partial Class Form56
         Me.Label138.Name = "Label138"
         Me.Label138.Size = New System.Drawing.Size(120, 20)
         Me.Label138.TabIndex = 64
-        Me.Label138.Text = "Label138"
+        Me.Label138.Text = ""
         '
         'ListBox11
         '
@@ -911,7 +911,7 @@ Partial Class Form56
         Me.Label140.Name = "Label140"
         Me.Label140.Size = New System.Drawing.Size(120, 20)
         Me.Label140.TabIndex = 67
-        Me.Label140.Text = "Label140"
+        Me.Label140.Text = "جديد"
         '
         'GroupBox17
         '
@@ -919,7 +919,7 @@ Partial Class Form56
         Me.GroupBox17.Name = "GroupBox17"
         Me.GroupBox17.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox17.TabIndex = 68
-        Me.GroupBox17.Text = "GroupBox17"
+        Me.GroupBox17.Text = ""
         '
         'Label68
         '
@@ -927,7 +927,7 @@ Partial Class Form56
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 69
-        Me.Label68.Text = "Label68"
+        Me.Label68.Text = ""
         '
         'Label141
         '
@@ -943,7 +943,7 @@ Partial Class Form56
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New System.Drawing.Size(120, 20)
         Me.Label143.TabIndex = 71
-        Me.Label143.Text = "Label143"
+        Me.Label143.Text = ""
         '
         'GroupBox15
         '
@@ -954,7 +954,7 @@ Partial Class Form56
         Me.GroupBox15.Name = "GroupBox15"
         Me.GroupBox15.Size = New System.Drawing.Size(342, 149)
         Me.GroupBox15.TabIndex = 72
-        Me.GroupBox15.Text = "GroupBox15"
+        Me.GroupBox15.Text = ""
         Me.GroupBox15.Visible = False
         '
         'ListBox10
@@ -970,7 +970,7 @@ Partial Class Form56
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 1
-        Me.Label122.Text = "Label122"
+        Me.Label122.Text = "إغلاق"
         '
         'TextBox12
         '
@@ -985,7 +985,7 @@ Partial Class Form56
         Me.Label123.Name = "Label123"
         Me.Label123.Size = New System.Drawing.Size(120, 20)
         Me.Label123.TabIndex = 73
-        Me.Label123.Text = "Label123"
+        Me.Label123.Text = "اختيار"
         '
         'Label124
         '
@@ -993,7 +993,7 @@ Partial Class Form56
         Me.Label124.Name = "Label124"
         Me.Label124.Size = New System.Drawing.Size(120, 20)
         Me.Label124.TabIndex = 74
-        Me.Label124.Text = "Label124"
+        Me.Label124.Text = ""
         '
         'Button13
         '
@@ -1001,7 +1001,7 @@ Partial Class Form56
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 75
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = ""
         '
         'Button14
         '
@@ -1009,7 +1009,7 @@ Partial Class Form56
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 76
-        Me.Button14.Text = "Button14"
+        Me.Button14.Text = ""
         '
         'Label144
         '
@@ -1025,7 +1025,7 @@ Partial Class Form56
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New System.Drawing.Size(120, 20)
         Me.Label145.TabIndex = 78
-        Me.Label145.Text = "Label145"
+        Me.Label145.Text = ""
         '
         'GroupBox4
         '
@@ -1034,7 +1034,7 @@ Partial Class Form56
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 79
-        Me.GroupBox4.Text = "GroupBox4"
+        Me.GroupBox4.Text = ""
         Me.GroupBox4.Visible = False
         '
         'Label71
@@ -1043,7 +1043,7 @@ Partial Class Form56
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 0
-        Me.Label71.Text = "Label71"
+        Me.Label71.Text = ""
         '
         'Label69
         '
@@ -1051,7 +1051,7 @@ Partial Class Form56
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 80
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = ""
         '
         'Label70
         '
@@ -1059,7 +1059,7 @@ Partial Class Form56
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 81
-        Me.Label70.Text = "Label70"
+        Me.Label70.Text = "حفظ"
         '
         'Label72
         '
@@ -1067,7 +1067,7 @@ Partial Class Form56
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 82
-        Me.Label72.Text = "Label72"
+        Me.Label72.Text = ""
         '
         'Button6
         '
@@ -1075,7 +1075,7 @@ Partial Class Form56
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 83
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "حفظ"
         '
         'Button5
         '
@@ -1083,7 +1083,7 @@ Partial Class Form56
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 84
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "حفظ"
         '
         'GroupBox5
         '
@@ -1093,7 +1093,7 @@ Partial Class Form56
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox5.TabIndex = 85
-        Me.GroupBox5.Text = "GroupBox5"
+        Me.GroupBox5.Text = ""
         Me.GroupBox5.Visible = False
         '
         'Label79
@@ -1110,7 +1110,7 @@ Partial Class Form56
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 1
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = "إغلاق"
         '
         'Label78
         '
@@ -1118,7 +1118,7 @@ Partial Class Form56
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 86
-        Me.Label78.Text = "Label78"
+        Me.Label78.Text = "إغلاق"
         '
         'Label80
         '
@@ -1126,7 +1126,7 @@ Partial Class Form56
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 87
-        Me.Label80.Text = "Label80"
+        Me.Label80.Text = ""
         '
         'TextBox7
         '
@@ -1151,7 +1151,7 @@ Partial Class Form56
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 0
-        Me.Label82.Text = "Label82"
+        Me.Label82.Text = "إضافة"
         '
         'Label58
         '
@@ -1159,7 +1159,7 @@ Partial Class Form56
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 1
-        Me.Label58.Text = "Label58"
+        Me.Label58.Text = "إضافة"
         '
         'ComboBox3
         '
@@ -1181,7 +1181,7 @@ Partial Class Form56
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 92
-        Me.GroupBox6.Text = "GroupBox6"
+        Me.GroupBox6.Text = ""
         Me.GroupBox6.Visible = False
         '
         'GroupBox9
@@ -1192,7 +1192,7 @@ Partial Class Form56
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox9.TabIndex = 93
-        Me.GroupBox9.Text = "GroupBox9"
+        Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
         '
         'TextBox8
@@ -1215,7 +1215,7 @@ Partial Class Form56
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 94
-        Me.Label83.Text = "Label83"
+        Me.Label83.Text = "إغلاق"
         '
         'Label90
         '
@@ -1223,7 +1223,7 @@ Partial Class Form56
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 95
-        Me.Label90.Text = "Label90"
+        Me.Label90.Text = "اختيار"
         '
         'Label91
         '
@@ -1231,7 +1231,7 @@ Partial Class Form56
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 96
-        Me.Label91.Text = "Label91"
+        Me.Label91.Text = ""
         '
         'Button4
         '
@@ -1239,7 +1239,7 @@ Partial Class Form56
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 97
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = ""
         '
         'Button3
         '
@@ -1247,7 +1247,7 @@ Partial Class Form56
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 98
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = ""
         '
         'DomainUpDown1
         '
@@ -1263,7 +1263,7 @@ Partial Class Form56
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 100
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = ""
         '
         'Label92
         '
@@ -1279,7 +1279,7 @@ Partial Class Form56
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 102
-        Me.Label93.Text = "Label93"
+        Me.Label93.Text = ""
         '
         'DateTimePicker1
         '
@@ -1298,7 +1298,7 @@ Partial Class Form56
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox10.TabIndex = 104
-        Me.GroupBox10.Text = "GroupBox10"
+        Me.GroupBox10.Text = ""
         Me.GroupBox10.Visible = False
         '
         'Label97
@@ -1307,7 +1307,7 @@ Partial Class Form56
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 0
-        Me.Label97.Text = "Label97"
+        Me.Label97.Text = ""
         '
         'Button7
         '
@@ -1315,7 +1315,7 @@ Partial Class Form56
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 1
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = "ترحيل"
         '
         'Label95
         '
@@ -1323,7 +1323,7 @@ Partial Class Form56
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 105
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = "ترحيل"
         '
         'Label96
         '
@@ -1331,7 +1331,7 @@ Partial Class Form56
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 106
-        Me.Label96.Text = "Label96"
+        Me.Label96.Text = ""
         '
         'Label98
         '
@@ -1339,7 +1339,7 @@ Partial Class Form56
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
         Me.Label98.TabIndex = 107
-        Me.Label98.Text = "Label98"
+        Me.Label98.Text = ""
         '
         'Button8
         '
@@ -1347,7 +1347,7 @@ Partial Class Form56
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 108
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = ""
         '
         'ListBox5
         '
@@ -1393,7 +1393,7 @@ Partial Class Form56
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 114
-        Me.Label75.Text = "Label75"
+        Me.Label75.Text = "إخفاء القائمة"
         '
         'Label73
         '
@@ -1401,7 +1401,7 @@ Partial Class Form56
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 115
-        Me.Label73.Text = "Label73"
+        Me.Label73.Text = "إخفاء القائمة"
         '
         'PictureBox1
         '
@@ -1416,7 +1416,7 @@ Partial Class Form56
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 117
-        Me.Label74.Text = "Label74"
+        Me.Label74.Text = "إخفاء القائمة"
         '
         'PictureBox2
         '
@@ -1447,7 +1447,7 @@ Partial Class Form56
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 121
-        Me.Label76.Text = "Label76"
+        Me.Label76.Text = "إخفاء القائمة"
         '
         'TreeView1
         '
@@ -1462,7 +1462,7 @@ Partial Class Form56
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 123
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "تعديل"
         '
         'Label30
         '
@@ -1470,7 +1470,7 @@ Partial Class Form56
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 124
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "حذف"
         '
         'Label29
         '
@@ -1478,7 +1478,7 @@ Partial Class Form56
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 125
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "حفظ"
         '
         'Label32
         '
@@ -1486,7 +1486,7 @@ Partial Class Form56
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 126
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label33
         '
@@ -1494,7 +1494,7 @@ Partial Class Form56
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 127
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = ""
         '
         'Label53
         '
@@ -1502,7 +1502,7 @@ Partial Class Form56
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 128
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = ""
         '
         'Label50
         '
@@ -1510,7 +1510,7 @@ Partial Class Form56
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 129
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = ""
         '
         'Label51
         '
@@ -1518,7 +1518,7 @@ Partial Class Form56
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 130
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = ""
         '
         'Label52
         '
@@ -1526,7 +1526,7 @@ Partial Class Form56
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 131
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = "تحديث"
         '
         'Label47
         '
@@ -1534,7 +1534,7 @@ Partial Class Form56
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 132
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'Label49
         '
@@ -1542,7 +1542,7 @@ Partial Class Form56
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 133
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "إخفاء القائمة"
         '
         'Label34
         '
@@ -1550,7 +1550,7 @@ Partial Class Form56
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 134
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "إخفاء القائمة"
         '
         'GroupBox7
         '
@@ -1558,7 +1558,7 @@ Partial Class Form56
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 135
-        Me.GroupBox7.Text = "GroupBox7"
+        Me.GroupBox7.Text = ""
         Me.GroupBox7.Visible = False
         '
         'Label127
@@ -1567,7 +1567,7 @@ Partial Class Form56
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
         Me.Label127.TabIndex = 136
-        Me.Label127.Text = "Label127"
+        Me.Label127.Text = "إخفاء القائمة"
         '
         'Label22
         '
@@ -1583,7 +1583,7 @@ Partial Class Form56
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 138
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'TextBox3
         '
@@ -1598,7 +1598,7 @@ Partial Class Form56
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 140
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "إخفاء القائمة"
         '
         'TextBox2
         '
@@ -1613,7 +1613,7 @@ Partial Class Form56
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 142
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "إخفاء القائمة"
         '
         'TextBox1
         '
@@ -1628,7 +1628,7 @@ Partial Class Form56
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 144
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "إخفاء القائمة"
         '
         'Label134
         '
@@ -1636,7 +1636,7 @@ Partial Class Form56
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
         Me.Label134.TabIndex = 145
-        Me.Label134.Text = "Label134"
+        Me.Label134.Text = "إخفاء القائمة"
         '
         'ListBox1
         '
@@ -1660,7 +1660,7 @@ Partial Class Form56
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
         Me.Label139.TabIndex = 148
-        Me.Label139.Text = "Label139"
+        Me.Label139.Text = ""
         '
         'Label126
         '
@@ -1668,7 +1668,7 @@ Partial Class Form56
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 149
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "إخفاء القائمة"
         '
         'Label89
         '
@@ -1676,7 +1676,7 @@ Partial Class Form56
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 150
-        Me.Label89.Text = "Label89"
+        Me.Label89.Text = "إخفاء القائمة"
         '
         'Label4
         '
@@ -1699,7 +1699,7 @@ Partial Class Form56
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 153
-        Me.Label86.Text = "Label86"
+        Me.Label86.Text = "إخفاء القائمة"
         '
         'TextBox18
         '
@@ -1714,7 +1714,7 @@ Partial Class Form56
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 155
-        Me.Label87.Text = "Label87"
+        Me.Label87.Text = "إخفاء القائمة"
         '
         'TextBox19
         '
@@ -1729,7 +1729,7 @@ Partial Class Form56
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 157
-        Me.Label88.Text = "Label88"
+        Me.Label88.Text = "إخفاء القائمة"
         '
         'TextBox24
         '
@@ -1744,7 +1744,7 @@ Partial Class Form56
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 159
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'Label135
         '
@@ -1752,7 +1752,7 @@ Partial Class Form56
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
         Me.Label135.TabIndex = 160
-        Me.Label135.Text = "Label135"
+        Me.Label135.Text = "إخفاء القائمة"
         '
         'Label142
         '
@@ -1760,7 +1760,7 @@ Partial Class Form56
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(120, 20)
         Me.Label142.TabIndex = 161
-        Me.Label142.Text = "Label142"
+        Me.Label142.Text = ""
         '
         'Label6
         '
@@ -1768,7 +1768,7 @@ Partial Class Form56
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 162
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = "إخفاء القائمة"
         '
         'ProgressBar1
         '
@@ -1790,7 +1790,7 @@ Partial Class Form56
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 165
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = ""
         '
         'Label24
         '
@@ -1798,7 +1798,7 @@ Partial Class Form56
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 166
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = ""
         '
         'Label15
         '
@@ -1806,7 +1806,7 @@ Partial Class Form56
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 167
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'Label26
         '
@@ -1814,7 +1814,7 @@ Partial Class Form56
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 168
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = ""
         '
         'Label61
         '
@@ -1822,7 +1822,7 @@ Partial Class Form56
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 169
-        Me.Label61.Text = "Label61"
+        Me.Label61.Text = ""
         '
         'Label28
         '
@@ -1830,7 +1830,7 @@ Partial Class Form56
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 170
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "إخفاء القائمة"
         '
         'GroupBox1
         '
@@ -1838,7 +1838,7 @@ Partial Class Form56
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox1.TabIndex = 171
-        Me.GroupBox1.Text = "GroupBox1"
+        Me.GroupBox1.Text = ""
         Me.GroupBox1.Visible = False
         '
         'Label7
@@ -1862,7 +1862,7 @@ Partial Class Form56
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 174
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label12
         '
@@ -1878,7 +1878,7 @@ Partial Class Form56
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 176
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'GroupBox2
         '
@@ -1886,7 +1886,7 @@ Partial Class Form56
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 177
-        Me.GroupBox2.Text = "GroupBox2"
+        Me.GroupBox2.Text = ""
         Me.GroupBox2.Visible = False
         '
         'Label21
@@ -1895,7 +1895,7 @@ Partial Class Form56
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 178
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'Label23
         '
@@ -1918,7 +1918,7 @@ Partial Class Form56
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 181
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'Label36
         '
@@ -1934,7 +1934,7 @@ Partial Class Form56
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 183
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = "إخفاء القائمة"
         '
         'Label40
         '
@@ -1950,7 +1950,7 @@ Partial Class Form56
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 185
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label42
         '
@@ -1958,7 +1958,7 @@ Partial Class Form56
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 186
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = ""
         '
         'Label44
         '
@@ -1974,7 +1974,7 @@ Partial Class Form56
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 188
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'Label27
         '
@@ -1982,7 +1982,7 @@ Partial Class Form56
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 189
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'Label46
         '
@@ -2005,7 +2005,7 @@ Partial Class Form56
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox3.TabIndex = 192
-        Me.GroupBox3.Text = "GroupBox3"
+        Me.GroupBox3.Text = ""
         Me.GroupBox3.Visible = False
         '
         'Label59
@@ -2014,7 +2014,7 @@ Partial Class Form56
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 193
-        Me.Label59.Text = "Label59"
+        Me.Label59.Text = ""
         '
         'TextBox5
         '
@@ -2029,7 +2029,7 @@ Partial Class Form56
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 195
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Label48
         '
@@ -2045,7 +2045,7 @@ Partial Class Form56
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 197
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'TextBox6
         '
@@ -2060,7 +2060,7 @@ Partial Class Form56
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 199
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'Label56
         '
@@ -2076,7 +2076,7 @@ Partial Class Form56
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 201
-        Me.Label57.Text = "Label57"
+        Me.Label57.Text = ""
         '
         'Label60
         '
@@ -2084,7 +2084,7 @@ Partial Class Form56
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 202
-        Me.Label60.Text = "Label60"
+        Me.Label60.Text = "إكمال التصنيع"
         '
         'Label62
         '
@@ -2092,7 +2092,7 @@ Partial Class Form56
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 203
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = "حذف"
         '
         'Label63
         '
@@ -2100,7 +2100,7 @@ Partial Class Form56
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 204
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "حفظ"
         '
         'Label64
         '
@@ -2108,7 +2108,7 @@ Partial Class Form56
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 205
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = ""
         '
         'Label65
         '
@@ -2116,7 +2116,7 @@ Partial Class Form56
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 206
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = ""
         '
         'Label66
         '
@@ -2124,7 +2124,7 @@ Partial Class Form56
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 207
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = ""
         '
         'Label67
         '
@@ -2132,7 +2132,7 @@ Partial Class Form56
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 208
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = ""
         '
         'RadioButton1
         '
@@ -2140,7 +2140,7 @@ Partial Class Form56
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 209
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Text = ""
         '
         'RadioButton2
         '
@@ -2148,7 +2148,7 @@ Partial Class Form56
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 210
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Text = ""
         '
         'MainMenu1
         '
@@ -2157,32 +2157,32 @@ Partial Class Form56
         'MenuItem2
         '
         Me.MenuItem2.Index = 0
-        Me.MenuItem2.Text = "MenuItem2"
+        Me.MenuItem2.Text = "حفظ"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 1
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "حذف"
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 2
-        Me.MenuItem4.Text = "MenuItem4"
+        Me.MenuItem4.Text = ""
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 3
-        Me.MenuItem5.Text = "MenuItem5"
+        Me.MenuItem5.Text = ""
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 4
-        Me.MenuItem6.Text = "MenuItem6"
+        Me.MenuItem6.Text = ""
         '
         'MenuItem1
         '
         Me.MenuItem1.Index = 5
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = ""
         '
         'ImageList1
         '
