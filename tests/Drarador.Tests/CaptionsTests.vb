@@ -16,7 +16,8 @@ Public Class CaptionsTests
         "Form8", "Form6", "Form9", "Form14", "Form20", "Form98", "Form120", "Form67", "Form101", "Form138", "Form66", "Form16", "Form96",
         "Form153", "Form35", "Form233", "Form116", "Form17", "Form15", "Form19", "Form189",
         "Form205", "Form165", "Form256", "Form128", "Form146", "Form244", "Form213", "Form218",
-        "Form240", "Form117", "Form215", "Form106", "Form227", "Form12", "Form3", "Form90", "Form89", "Form87", "Form56", "Form48", "Form62", "Form231"}
+        "Form240", "Form117", "Form215", "Form106", "Form227", "Form12", "Form3", "Form90", "Form89", "Form87", "Form56", "Form48", "Form62", "Form231",
+        "Form37", "Form123", "Form132", "Form140", "Form209", "Form33", "Form214"}
 
     ' A screen opened as the screens test opens it shows, on no button, label, box, tool-strip or menu item, tab or
     ' grid column, the control's own name ("ToolStripButton2", "Label14", "Column4") as its text.
