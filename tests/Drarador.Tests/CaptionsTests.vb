@@ -8,7 +8,8 @@ Public Class CaptionsTests
         Me.program = program
     End Sub
 
-    ' The screens whose captions are written so far (the others still show their controls' names).
+    ' The screens whose captions are written (every screen whose layout or resources were written since the first
+    ' commit, except the main window, which the fixture opens).
     Private Shared ReadOnly Captioned As String() = {
         "Form4", "Form10", "Form13", "Form39", "Form43", "Form77", "Form79", "Form80", "Form81", "Form103",
         "Form113", "Form115", "Form130", "Form143", "Form144", "Form149", "Form151", "Form152", "Form167", "Form176",
@@ -17,7 +18,7 @@ Public Class CaptionsTests
         "Form153", "Form35", "Form233", "Form116", "Form17", "Form15", "Form19", "Form189",
         "Form205", "Form165", "Form256", "Form128", "Form146", "Form244", "Form213", "Form218",
         "Form240", "Form117", "Form215", "Form106", "Form227", "Form12", "Form3", "Form90", "Form89", "Form87", "Form56", "Form48", "Form62", "Form231",
-        "Form37", "Form123", "Form132", "Form140", "Form209", "Form33", "Form214"}
+        "Form37", "Form123", "Form132", "Form140", "Form209", "Form33", "Form214", "Form104", "Form211"}
 
     ' A screen opened as the screens test opens it shows, on no button, label, box, tool-strip or menu item, tab or
     ' grid column, the control's own name ("ToolStripButton2", "Label14", "Column4") as its text.
@@ -47,9 +48,12 @@ Public Class CaptionsTests
                         If p IsNot Nothing Then shown = CStr(p.GetValue(part))
                     End If
                     Dim partName = CStr(part.GetType().GetProperty("Name", GetType(String))?.GetValue(part))
-                    ' A form's title is its own; a tool strip or panel shows no text of its own.
+                    ' A form's title is its own; a tool strip, panel or tab control shows no text of its own. A list
+                    ' column that no one named shows "ColumnHeader".
+                    If part.GetType().Name = "ColumnHeader" AndAlso shown = "ColumnHeader" Then named.Add(name & "." & partName)
                     If Not String.IsNullOrEmpty(shown) AndAlso shown = partName AndAlso Not TypeOf part Is Form AndAlso
-                        Not TypeOf part Is ToolStrip AndAlso Not (TypeOf part Is Panel AndAlso Not TypeOf part Is TabPage) Then
+                        Not TypeOf part Is ToolStrip AndAlso Not (TypeOf part Is Panel AndAlso Not TypeOf part Is TabPage) AndAlso
+                        Not TypeOf part Is TabControl Then
                         named.Add(name & "." & partName)
                     End If
                 Next
