@@ -377,7 +377,7 @@ Partial Class Form10
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 22
-        Me.RadioButton7.Text = "الخيار الثاني"
+        Me.RadioButton7.Text = "الخصم على إجمالي الفاتورة"
         '
         'RadioButton8
         '
@@ -385,7 +385,7 @@ Partial Class Form10
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 23
-        Me.RadioButton8.Text = "الخيار الأول"
+        Me.RadioButton8.Text = "الخصم من أسطر الفاتورة"
         '
         'TextBox13
         '
