@@ -106,22 +106,22 @@ Partial Class Form106
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "عرض"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "إغلاق"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "طباعة"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
         '
         'DataGridView1
         '
@@ -135,67 +135,67 @@ Partial Class Form106
         '
         'Column1
         '
-        Me.Column1.HeaderText = "التاريخ"
+        Me.Column1.HeaderText = "Column1"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "نوع الحركة"
+        Me.Column2.HeaderText = "Column2"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "الرقم"
+        Me.Column12.HeaderText = "Column12"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "الكمية"
+        Me.Column13.HeaderText = "Column13"
         Me.Column13.Name = "Column13"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "الوحدة"
+        Me.Column3.HeaderText = "Column3"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "السعر"
+        Me.Column14.HeaderText = "Column14"
         Me.Column14.Name = "Column14"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "الوارد"
+        Me.Column4.HeaderText = "Column4"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "الصادر"
+        Me.Column5.HeaderText = "Column5"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "المادة"
+        Me.Column6.HeaderText = "Column6"
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "مجموع الوارد"
+        Me.Column7.HeaderText = "Column7"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "مجموع الصادر"
+        Me.Column8.HeaderText = "Column8"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "العجز"
+        Me.Column9.HeaderText = "Column9"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "المستودع"
+        Me.Column10.HeaderText = "Column10"
         Me.Column10.Name = "Column10"
         '
         'ComboBox2
@@ -298,57 +298,57 @@ Partial Class Form106
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "رمز المادة"
+        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = "اسم المادة"
+        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = "الصنف"
+        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "الرصيد والوارد"
+        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "الصادر"
+        Me.Column15.HeaderText = "Column15"
         Me.Column15.Name = "Column15"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "المطلوب بالفواتير"
+        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "الوحدة"
+        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = "العجز"
+        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = "المستودع"
+        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "Column11"
         Me.Column11.Name = "Column11"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = ""
+        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'PictureBox1
@@ -364,7 +364,7 @@ Partial Class Form106
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 18
-        Me.Label11.Text = "بحث عن صنف"
+        Me.Label11.Text = "Label11"
         '
         'CheckBox1
         '
@@ -372,7 +372,7 @@ Partial Class Form106
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 19
-        Me.CheckBox1.Text = "المواد التي فيها عجز فقط"
+        Me.CheckBox1.Text = "CheckBox1"
         '
         'CheckBox2
         '
@@ -380,7 +380,7 @@ Partial Class Form106
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 20
-        Me.CheckBox2.Text = "مع الرصيد السابق"
+        Me.CheckBox2.Text = "CheckBox2"
         '
         'Label10
         '
@@ -388,7 +388,7 @@ Partial Class Form106
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 21
-        Me.Label10.Text = "بحث عن مجموعة"
+        Me.Label10.Text = "Label10"
         '
         'Label6
         '
@@ -396,7 +396,7 @@ Partial Class Form106
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 22
-        Me.Label6.Text = "بحث عن حساب"
+        Me.Label6.Text = "Label6"
         '
         'Label8
         '
@@ -404,7 +404,7 @@ Partial Class Form106
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 23
-        Me.Label8.Text = "بحث عن مادة"
+        Me.Label8.Text = "Label8"
         '
         'Form106
         '

@@ -184,17 +184,17 @@ Partial Class Form117
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "رقم المعاملة"
+        Me.ToolStripLabel2.Text = "ToolStripLabel2"
         '
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "الأولى"
+        Me.ToolStripButton6.Text = "ToolStripButton6"
         '
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "السابقة"
+        Me.ToolStripButton7.Text = "ToolStripButton7"
         '
         'ToolStripTextBox1
         '
@@ -204,27 +204,27 @@ Partial Class Form117
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "التالية"
+        Me.ToolStripButton8.Text = "ToolStripButton8"
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "الأخيرة"
+        Me.ToolStripButton9.Text = "ToolStripButton9"
         '
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = "المستخدم"
+        Me.ToolStripLabel3.Text = "ToolStripLabel3"
         '
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = ""
+        Me.ToolStripLabel4.Text = "ToolStripLabel4"
         '
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "ToolStripLabel5"
         '
         'ToolStrip1
         '
@@ -237,27 +237,27 @@ Partial Class Form117
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "جديد"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "حفظ"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "حذف"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "إغلاق"
+        Me.ToolStripButton5.Text = "ToolStripButton5"
         '
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "إعادة حفظ كل المعاملات"
+        Me.ToolStripMenuItem25.Text = "ToolStripMenuItem25"
         '
         'Label10
         '
@@ -265,7 +265,7 @@ Partial Class Form117
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 2
-        Me.Label10.Text = "حساب دائن الرسوم"
+        Me.Label10.Text = "Label10"
         '
         'ComboBox1
         '
@@ -287,7 +287,7 @@ Partial Class Form117
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 5
-        Me.Label2.Text = "حساب دائن التأمين"
+        Me.Label2.Text = "Label2"
         '
         'ComboBox2
         '
@@ -302,7 +302,7 @@ Partial Class Form117
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 7
-        Me.Label1.Text = ""
+        Me.Label1.Text = "Label1"
         '
         'Label3
         '
@@ -310,7 +310,7 @@ Partial Class Form117
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 8
-        Me.Label3.Text = ""
+        Me.Label3.Text = "Label3"
         '
         'TextBox1
         '
@@ -325,7 +325,7 @@ Partial Class Form117
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 10
-        Me.Label4.Text = ""
+        Me.Label4.Text = "Label4"
         '
         'Label5
         '
@@ -333,7 +333,7 @@ Partial Class Form117
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 11
-        Me.Label5.Text = "رقم البائع"
+        Me.Label5.Text = "Label5"
         '
         'TextBox2
         '
@@ -348,7 +348,7 @@ Partial Class Form117
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 13
-        Me.Label6.Text = ""
+        Me.Label6.Text = "Label6"
         '
         'TextBox3
         '
@@ -363,7 +363,7 @@ Partial Class Form117
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 15
-        Me.Label7.Text = "رقم الجوال"
+        Me.Label7.Text = "Label7"
         '
         'TextBox4
         '
@@ -378,7 +378,7 @@ Partial Class Form117
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 17
-        Me.Label8.Text = "رقم المشتري"
+        Me.Label8.Text = "Label8"
         '
         'TextBox5
         '
@@ -393,7 +393,7 @@ Partial Class Form117
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 19
-        Me.Label9.Text = ""
+        Me.Label9.Text = "Label9"
         '
         'TextBox6
         '
@@ -408,7 +408,7 @@ Partial Class Form117
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 21
-        Me.Label11.Text = ""
+        Me.Label11.Text = "Label11"
         '
         'TextBox7
         '
@@ -430,7 +430,7 @@ Partial Class Form117
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 24
-        Me.Label12.Text = ""
+        Me.Label12.Text = "Label12"
         '
         'ComboBox6
         '
@@ -445,7 +445,7 @@ Partial Class Form117
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 26
-        Me.Label13.Text = ""
+        Me.Label13.Text = "Label13"
         '
         'ComboBox7
         '
@@ -460,7 +460,7 @@ Partial Class Form117
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 28
-        Me.Label14.Text = "نوع المعاملة"
+        Me.Label14.Text = "Label14"
         '
         'ComboBox8
         '
@@ -475,7 +475,7 @@ Partial Class Form117
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 30
-        Me.Label15.Text = ""
+        Me.Label15.Text = "Label15"
         '
         'Label16
         '
@@ -483,7 +483,7 @@ Partial Class Form117
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 31
-        Me.Label16.Text = "الرسوم"
+        Me.Label16.Text = "Label16"
         '
         'TextBox8
         '
@@ -498,7 +498,7 @@ Partial Class Form117
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 33
-        Me.Label17.Text = "التأمين"
+        Me.Label17.Text = "Label17"
         '
         'TextBox9
         '
@@ -513,7 +513,7 @@ Partial Class Form117
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 35
-        Me.Label18.Text = "الأتعاب"
+        Me.Label18.Text = "Label18"
         '
         'TextBox10
         '
@@ -528,7 +528,7 @@ Partial Class Form117
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 37
-        Me.Label20.Text = ""
+        Me.Label20.Text = "Label20"
         '
         'TextBox11
         '
@@ -549,22 +549,22 @@ Partial Class Form117
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "المبلغ"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "الحساب"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "البيان"
+        Me.DataGridViewTextBoxColumn3.HeaderText = "DataGridViewTextBoxColumn3"
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = ""
+        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
         '
         'Label21
@@ -573,7 +573,7 @@ Partial Class Form117
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 40
-        Me.Label21.Text = ""
+        Me.Label21.Text = "Label21"
         '
         'DateTimePicker1
         '
@@ -590,7 +590,7 @@ Partial Class Form117
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 42
-        Me.Label23.Text = ""
+        Me.Label23.Text = "Label23"
         '
         'ComboBox9
         '
@@ -626,7 +626,7 @@ Partial Class Form117
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 47
-        Me.Label29.Text = ""
+        Me.Label29.Text = "Label29"
         '
         'TextBox15
         '

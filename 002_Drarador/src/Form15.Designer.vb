@@ -121,7 +121,7 @@ Partial Class Form15
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = "وسطي التكلفة"
+        Me.RadioButton3.Text = "RadioButton3"
         '
         'Label21
         '
@@ -129,7 +129,7 @@ Partial Class Form15
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 3
-        Me.Label21.Text = "المجموع"
+        Me.Label21.Text = "Label21"
         '
         'Label26
         '
@@ -137,7 +137,7 @@ Partial Class Form15
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 4
-        Me.Label26.Text = "الخصم"
+        Me.Label26.Text = "Label26"
         '
         'Label23
         '
@@ -145,7 +145,7 @@ Partial Class Form15
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 5
-        Me.Label23.Text = "الإجمالي"
+        Me.Label23.Text = "Label23"
         '
         'Label28
         '
@@ -153,7 +153,7 @@ Partial Class Form15
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 6
-        Me.Label28.Text = "بحث عن حساب"
+        Me.Label28.Text = "Label28"
         '
         'ListBox10
         '
@@ -176,7 +176,7 @@ Partial Class Form15
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 9
-        Me.Label29.Text = "المجموعة"
+        Me.Label29.Text = "Label29"
         '
         'Label30
         '
@@ -184,7 +184,7 @@ Partial Class Form15
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 10
-        Me.Label30.Text = "بحث عن مجموعة"
+        Me.Label30.Text = "Label30"
         '
         'Label24
         '
@@ -219,22 +219,22 @@ Partial Class Form15
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "عرض التقرير"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "طباعة"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "إغلاق"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
         '
         'ListBox9
         '
@@ -250,7 +250,7 @@ Partial Class Form15
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 16
-        Me.Label2.Text = "بحث عن حساب"
+        Me.Label2.Text = "Label2"
         '
         'Label1
         '
@@ -258,7 +258,7 @@ Partial Class Form15
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 17
-        Me.Label1.Text = "الحساب"
+        Me.Label1.Text = "Label1"
         '
         'TextBox1
         '
@@ -287,7 +287,7 @@ Partial Class Form15
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 21
-        Me.Label3.Text = "إلى تاريخ"
+        Me.Label3.Text = "Label3"
         '
         'Label4
         '
@@ -295,7 +295,7 @@ Partial Class Form15
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 22
-        Me.Label4.Text = "من تاريخ"
+        Me.Label4.Text = "Label4"
         '
         'Label31
         '
@@ -303,7 +303,7 @@ Partial Class Form15
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 23
-        Me.Label31.Text = "المادة"
+        Me.Label31.Text = "Label31"
         '
         'TextBox2
         '
@@ -325,7 +325,7 @@ Partial Class Form15
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 26
-        Me.RadioButton1.Text = "وسطي سعر المبيعات"
+        Me.RadioButton1.Text = "RadioButton1"
         '
         'RadioButton2
         '
@@ -333,7 +333,7 @@ Partial Class Form15
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 27
-        Me.RadioButton2.Text = "سعر آخر شراء"
+        Me.RadioButton2.Text = "RadioButton2"
         '
         'Label18
         '
@@ -365,7 +365,7 @@ Partial Class Form15
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 31
-        Me.CheckBox2.Text = "إظهار المواد التي لم تُبع"
+        Me.CheckBox2.Text = "CheckBox2"
         '
         'TextBox3
         '
@@ -380,7 +380,7 @@ Partial Class Form15
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 33
-        Me.Label7.Text = "بحث عن مادة"
+        Me.Label7.Text = "Label7"
         '
         'Panel1
         '
@@ -398,7 +398,7 @@ Partial Class Form15
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 0
-        Me.RadioButton4.Text = "كل المبيعات"
+        Me.RadioButton4.Text = "RadioButton4"
         '
         'RadioButton5
         '
@@ -406,7 +406,7 @@ Partial Class Form15
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 1
-        Me.RadioButton5.Text = "مبيع آجل"
+        Me.RadioButton5.Text = "RadioButton5"
         '
         'RadioButton6
         '
@@ -414,7 +414,7 @@ Partial Class Form15
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "مبيع نقدي"
+        Me.RadioButton6.Text = "RadioButton6"
         '
         'Form15
         '

@@ -124,7 +124,7 @@ Partial Class Form17
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 4
-        Me.Label20.Text = ""
+        Me.Label20.Text = "Label20"
         '
         'Label21
         '
@@ -148,7 +148,7 @@ Partial Class Form17
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 7
-        Me.Label29.Text = "معاينة قبل الطباعة"
+        Me.Label29.Text = "Label29"
         '
         'Label30
         '
@@ -156,7 +156,7 @@ Partial Class Form17
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 8
-        Me.Label30.Text = "معاينة قبل الطباعة"
+        Me.Label30.Text = "Label30"
         '
         'Label31
         '
@@ -164,7 +164,7 @@ Partial Class Form17
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 9
-        Me.Label31.Text = ""
+        Me.Label31.Text = "Label31"
         '
         'ListBox3
         '
@@ -179,7 +179,7 @@ Partial Class Form17
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 11
-        Me.Label32.Text = ""
+        Me.Label32.Text = "Label32"
         '
         'Label33
         '
@@ -203,7 +203,7 @@ Partial Class Form17
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 14
-        Me.Label35.Text = ""
+        Me.Label35.Text = "Label35"
         '
         'RadioButton2
         '
@@ -211,7 +211,7 @@ Partial Class Form17
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 15
-        Me.RadioButton2.Text = ""
+        Me.RadioButton2.Text = "RadioButton2"
         '
         'DataGrid1
         '
@@ -226,7 +226,7 @@ Partial Class Form17
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 17
-        Me.Button1.Text = ""
+        Me.Button1.Text = "Button1"
         '
         'Button2
         '
@@ -234,7 +234,7 @@ Partial Class Form17
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 18
-        Me.Button2.Text = ""
+        Me.Button2.Text = "Button2"
         '
         'Label4
         '
@@ -242,7 +242,7 @@ Partial Class Form17
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 19
-        Me.Label4.Text = "إغلاق"
+        Me.Label4.Text = "Label4"
         '
         'Label6
         '
@@ -250,7 +250,7 @@ Partial Class Form17
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 20
-        Me.Label6.Text = ""
+        Me.Label6.Text = "Label6"
         '
         'CheckBox1
         '
@@ -258,7 +258,7 @@ Partial Class Form17
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 21
-        Me.CheckBox1.Text = "إظهار الحسابات الصفرية"
+        Me.CheckBox1.Text = "CheckBox1"
         '
         'GroupBox1
         '
@@ -270,7 +270,7 @@ Partial Class Form17
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(312, 74)
         Me.GroupBox1.TabIndex = 22
-        Me.GroupBox1.Text = "الفترة"
+        Me.GroupBox1.Text = "GroupBox1"
         '
         'RadioButton1
         '
@@ -278,7 +278,7 @@ Partial Class Form17
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = "للفترة المحددة"
+        Me.RadioButton1.Text = "RadioButton1"
         '
         'DateTimePicker2
         '
@@ -300,7 +300,7 @@ Partial Class Form17
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 3
-        Me.Label5.Text = "عرض التقرير"
+        Me.Label5.Text = "Label5"
         '
         'Label24
         '
@@ -324,7 +324,7 @@ Partial Class Form17
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 25
-        Me.Label7.Text = "مجموع الدائن"
+        Me.Label7.Text = "Label7"
         '
         'Label10
         '
@@ -332,7 +332,7 @@ Partial Class Form17
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 26
-        Me.Label10.Text = "مجموع المدين"
+        Me.Label10.Text = "Label10"
         '
         'Label26
         '
@@ -340,7 +340,7 @@ Partial Class Form17
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 27
-        Me.Label26.Text = "الرصيد"
+        Me.Label26.Text = "Label26"
         '
         'Label13
         '
@@ -348,7 +348,7 @@ Partial Class Form17
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 28
-        Me.Label13.Text = "المستوى الأول"
+        Me.Label13.Text = "Label13"
         '
         'Label11
         '
@@ -356,7 +356,7 @@ Partial Class Form17
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 29
-        Me.Label11.Text = "المستوى الثاني"
+        Me.Label11.Text = "Label11"
         '
         'Label12
         '
@@ -364,7 +364,7 @@ Partial Class Form17
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 30
-        Me.Label12.Text = "المستوى الثالث"
+        Me.Label12.Text = "Label12"
         '
         'Label14
         '
@@ -372,7 +372,7 @@ Partial Class Form17
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 31
-        Me.Label14.Text = "المستوى الرابع"
+        Me.Label14.Text = "Label14"
         '
         'Label15
         '
@@ -380,7 +380,7 @@ Partial Class Form17
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 32
-        Me.Label15.Text = "المستوى الخامس"
+        Me.Label15.Text = "Label15"
         '
         'ToolTip1
         '

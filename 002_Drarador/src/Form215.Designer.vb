@@ -213,22 +213,22 @@ Partial Class Form215
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "عرض"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "طباعة"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "إغلاق"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
         '
         'DataGridView1
         '
@@ -242,97 +242,97 @@ Partial Class Form215
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "الإجمالي مع الضريبة"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "Column15"
         Me.DataGridViewTextBoxColumn1.Name = "Column15"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = "الرقم"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "Column2"
         Me.DataGridViewTextBoxColumn2.Name = "Column2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = "نوع الحركة"
+        Me.DataGridViewTextBoxColumn3.HeaderText = "Column3"
         Me.DataGridViewTextBoxColumn3.Name = "Column3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = "الحساب"
+        Me.DataGridViewTextBoxColumn4.HeaderText = "Column4"
         Me.DataGridViewTextBoxColumn4.Name = "Column4"
         '
         'DataGridViewTextBoxColumn5
         '
-        Me.DataGridViewTextBoxColumn5.HeaderText = ""
+        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = "مشتريات بنسبة أساسية"
+        Me.DataGridViewTextBoxColumn6.HeaderText = "Column6"
         Me.DataGridViewTextBoxColumn6.Name = "Column6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = "الرقم الضريبي"
+        Me.DataGridViewTextBoxColumn7.HeaderText = "Column7"
         Me.DataGridViewTextBoxColumn7.Name = "Column7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = "مشتريات معفاة"
+        Me.DataGridViewTextBoxColumn8.HeaderText = "Column8"
         Me.DataGridViewTextBoxColumn8.Name = "Column8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "استيرادات بنسبة أساسية"
+        Me.DataGridViewTextBoxColumn9.HeaderText = "Column9"
         Me.DataGridViewTextBoxColumn9.Name = "Column9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "مشتريات بنسبة صفرية"
+        Me.DataGridViewTextBoxColumn10.HeaderText = "Column10"
         Me.DataGridViewTextBoxColumn10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = "ضريبة القيمة المضافة"
+        Me.DataGridViewTextBoxColumn11.HeaderText = "Column11"
         Me.DataGridViewTextBoxColumn11.Name = "Column11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "الفرع"
+        Me.DataGridViewTextBoxColumn12.HeaderText = "Column12"
         Me.DataGridViewTextBoxColumn12.Name = "Column12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "المرجع"
+        Me.DataGridViewTextBoxColumn13.HeaderText = "Column13"
         Me.DataGridViewTextBoxColumn13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = "استيرادات باحتساب عكسي"
+        Me.DataGridViewTextBoxColumn14.HeaderText = "Column14"
         Me.DataGridViewTextBoxColumn14.Name = "Column14"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "المستودع"
+        Me.Column17.HeaderText = "Column17"
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "الحساب المقابل"
+        Me.Column18.HeaderText = "Column18"
         Me.Column18.Name = "Column18"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "البيان"
+        Me.Column5.HeaderText = "Column5"
         Me.Column5.Name = "Column5"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "التاريخ"
+        Me.Column1.HeaderText = "Column1"
         Me.Column1.Name = "Column1"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "تدقيق الضريبة"
+        Me.Column16.HeaderText = "Column16"
         Me.Column16.Name = "Column16"
         '
         'Button4
@@ -341,7 +341,7 @@ Partial Class Form215
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 4
-        Me.Button4.Text = "حتى الآن"
+        Me.Button4.Text = "Button4"
         '
         'Button3
         '
@@ -349,7 +349,7 @@ Partial Class Form215
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 5
-        Me.Button3.Text = "اليوم التالي"
+        Me.Button3.Text = "Button3"
         '
         'Button2
         '
@@ -357,7 +357,7 @@ Partial Class Form215
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 6
-        Me.Button2.Text = "اليوم السابق"
+        Me.Button2.Text = "Button2"
         '
         'Button1
         '
@@ -365,7 +365,7 @@ Partial Class Form215
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 7
-        Me.Button1.Text = "من بداية السنة"
+        Me.Button1.Text = "Button1"
         '
         'Label11
         '
@@ -373,7 +373,7 @@ Partial Class Form215
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 8
-        Me.Label11.Text = "الفرع"
+        Me.Label11.Text = "Label11"
         '
         'ComboBox5
         '
@@ -395,7 +395,7 @@ Partial Class Form215
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 11
-        Me.Label9.Text = ""
+        Me.Label9.Text = "Label9"
         '
         'Button5
         '
@@ -403,7 +403,7 @@ Partial Class Form215
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 12
-        Me.Button5.Text = ""
+        Me.Button5.Text = "Button5"
         '
         'DateTimePicker2
         '
@@ -429,7 +429,7 @@ Partial Class Form215
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 15
-        Me.Label6.Text = "من تاريخ"
+        Me.Label6.Text = "Label6"
         '
         'Label4
         '
@@ -437,7 +437,7 @@ Partial Class Form215
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 16
-        Me.Label4.Text = "إلى تاريخ"
+        Me.Label4.Text = "Label4"
         '
         'Label1
         '
@@ -445,7 +445,7 @@ Partial Class Form215
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 17
-        Me.Label1.Text = "الفترة الضريبية"
+        Me.Label1.Text = "Label1"
         '
         'ComboBox1
         '
@@ -461,7 +461,7 @@ Partial Class Form215
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 19
-        Me.Label2.Text = "بحث عن حساب"
+        Me.Label2.Text = "Label2"
         '
         'TextBox2
         '
@@ -476,7 +476,7 @@ Partial Class Form215
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 21
-        Me.Label3.Text = "مشتريات بنسبة أساسية"
+        Me.Label3.Text = "Label3"
         '
         'Label13
         '
@@ -492,7 +492,7 @@ Partial Class Form215
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 23
-        Me.Label17.Text = "ضريبة المدخلات"
+        Me.Label17.Text = "Label17"
         '
         'Label16
         '
@@ -508,7 +508,7 @@ Partial Class Form215
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 25
-        Me.Label12.Text = "استيرادات بنسبة أساسية"
+        Me.Label12.Text = "Label12"
         '
         'Label5
         '
@@ -524,7 +524,7 @@ Partial Class Form215
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 27
-        Me.Label7.Text = "مشتريات بنسبة صفرية"
+        Me.Label7.Text = "Label7"
         '
         'Label8
         '
@@ -540,7 +540,7 @@ Partial Class Form215
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 29
-        Me.Label14.Text = "مشتريات معفاة"
+        Me.Label14.Text = "Label14"
         '
         'Label15
         '
@@ -556,7 +556,7 @@ Partial Class Form215
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 31
-        Me.Label18.Text = "استيرادات باحتساب عكسي"
+        Me.Label18.Text = "Label18"
         '
         'PictureBox1
         '
@@ -579,7 +579,7 @@ Partial Class Form215
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 34
-        Me.Label21.Text = "إجمالي المشتريات"
+        Me.Label21.Text = "Label21"
         '
         'Label22
         '
@@ -595,7 +595,7 @@ Partial Class Form215
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 36
-        Me.Label23.Text = ""
+        Me.Label23.Text = "Label23"
         '
         'ProgressBar1
         '
@@ -610,7 +610,7 @@ Partial Class Form215
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 38
-        Me.Label24.Text = "المشتريات الخاضعة"
+        Me.Label24.Text = "Label24"
         '
         'ComboBox2
         '
@@ -634,7 +634,7 @@ Partial Class Form215
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 41
-        Me.Label26.Text = "المشتريات غير الخاضعة"
+        Me.Label26.Text = "Label26"
         '
         'Label27
         '
@@ -650,7 +650,7 @@ Partial Class Form215
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 43
-        Me.Label28.Text = "مرتجعات غير خاضعة"
+        Me.Label28.Text = "Label28"
         '
         'Label29
         '
@@ -666,7 +666,7 @@ Partial Class Form215
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 45
-        Me.Label30.Text = "مرتجعات خاضعة"
+        Me.Label30.Text = "Label30"
         '
         'Label31
         '
@@ -682,7 +682,7 @@ Partial Class Form215
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 47
-        Me.CheckBox2.Text = "إظهار المستودع"
+        Me.CheckBox2.Text = "CheckBox2"
         '
         'CheckBox3
         '
@@ -690,7 +690,7 @@ Partial Class Form215
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 48
-        Me.CheckBox3.Text = "إظهار الحساب المقابل"
+        Me.CheckBox3.Text = "CheckBox3"
         '
         'CheckBox4
         '
@@ -698,7 +698,7 @@ Partial Class Form215
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 49
-        Me.CheckBox4.Text = "إظهار البيان"
+        Me.CheckBox4.Text = "CheckBox4"
         '
         'Label48
         '
@@ -802,7 +802,7 @@ Partial Class Form215
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 62
-        Me.CheckBox1.Text = "تدقيق نسبة الضريبة"
+        Me.CheckBox1.Text = "CheckBox1"
         '
         'Label57
         '

@@ -108,22 +108,22 @@ Partial Class Form227
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "طباعة"
+        Me.ToolStripButton2.Text = "ToolStripButton2"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "إغلاق"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "عرض"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'TextBox3
         '
@@ -233,92 +233,92 @@ Partial Class Form227
         '
         'Column15
         '
-        Me.Column15.HeaderText = "نقطة البيع"
+        Me.Column15.HeaderText = "Column15"
         Me.Column15.Name = "Column15"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "التاريخ"
+        Me.Column1.HeaderText = "Column1"
         Me.Column1.Name = "Column1"
         '
         'Column12
         '
-        Me.Column12.HeaderText = "الفرع"
+        Me.Column12.HeaderText = "Column12"
         Me.Column12.Name = "Column12"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "نوع الحركة"
+        Me.Column3.HeaderText = "Column3"
         Me.Column3.Name = "Column3"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "الرقم"
+        Me.Column2.HeaderText = "Column2"
         Me.Column2.Name = "Column2"
         '
         'Column7
         '
-        Me.Column7.HeaderText = "الرقم الضريبي"
+        Me.Column7.HeaderText = "Column7"
         Me.Column7.Name = "Column7"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "الحساب"
+        Me.Column4.HeaderText = "Column4"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "البيان"
+        Me.Column5.HeaderText = "Column5"
         Me.Column5.Name = "Column5"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "المرجع"
+        Me.Column13.HeaderText = "Column13"
         Me.Column13.Name = "Column13"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "مبيعات بالنسبة الأساسية"
+        Me.Column6.HeaderText = "Column6"
         Me.Column6.Name = "Column6"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "مبيعات ضريبة نوع 5"
+        Me.Column9.HeaderText = "Column9"
         Me.Column9.Name = "Column9"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "مبيعات بالنسبة الصفرية"
+        Me.Column14.HeaderText = "Column14"
         Me.Column14.Name = "Column14"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "مبيعات ضريبة نوع 6"
+        Me.Column10.HeaderText = "Column10"
         Me.Column10.Name = "Column10"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "مبيعات معفاة"
+        Me.Column8.HeaderText = "Column8"
         Me.Column8.Name = "Column8"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "ضريبة القيمة المضافة"
+        Me.Column11.HeaderText = "Column11"
         Me.Column11.Name = "Column11"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "فرق نسبة الضريبة"
+        Me.Column16.HeaderText = "Column16"
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "مطابقة القيد"
+        Me.Column17.HeaderText = "Column17"
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column18.HeaderText = "Column18"
         Me.Column18.Name = "Column18"
         '
         'PictureBox1
@@ -453,7 +453,7 @@ Partial Class Form227
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 31
-        Me.CheckBox3.Text = "مع مرتجعات المبيعات"
+        Me.CheckBox3.Text = "CheckBox3"
         '
         'ProgressBar1
         '
@@ -468,7 +468,7 @@ Partial Class Form227
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 33
-        Me.CheckBox1.Text = "مطابقة الضريبة مع النسبة"
+        Me.CheckBox1.Text = "CheckBox1"
         '
         'CheckBox2
         '
@@ -476,7 +476,7 @@ Partial Class Form227
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 34
-        Me.CheckBox2.Text = "مطابقة الضريبة مع القيود"
+        Me.CheckBox2.Text = "CheckBox2"
         '
         'Label30
         '
@@ -492,7 +492,7 @@ Partial Class Form227
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 36
-        Me.Button3.Text = "اليوم التالي"
+        Me.Button3.Text = "Button3"
         '
         'Button2
         '
@@ -500,7 +500,7 @@ Partial Class Form227
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 37
-        Me.Button2.Text = "اليوم السابق"
+        Me.Button2.Text = "Button2"
         '
         'Button4
         '
@@ -508,7 +508,7 @@ Partial Class Form227
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 38
-        Me.Button4.Text = "حتى الآن"
+        Me.Button4.Text = "Button4"
         '
         'Button1
         '
@@ -516,7 +516,7 @@ Partial Class Form227
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 39
-        Me.Button1.Text = "من بداية السنة"
+        Me.Button1.Text = "Button1"
         '
         'Process1
         '

@@ -111,22 +111,22 @@ Partial Class Form240
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "ToolStripLabel1"
         '
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "عرض"
+        Me.ToolStripButton1.Text = "ToolStripButton1"
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "ToolStripButton4"
         '
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "إغلاق"
+        Me.ToolStripButton3.Text = "ToolStripButton3"
         '
         'DateTimePicker3
         '
@@ -148,7 +148,7 @@ Partial Class Form240
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 4
-        Me.CheckBox8.Text = "حسب الوقت"
+        Me.CheckBox8.Text = "CheckBox8"
         '
         'ComboBox1
         '
@@ -195,42 +195,42 @@ Partial Class Form240
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = ""
+        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = ""
+        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = ""
+        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = ""
+        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn23
         '
-        Me.DataGridViewTextBoxColumn23.HeaderText = ""
+        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
         '
         'DataGridViewTextBoxColumn24
         '
-        Me.DataGridViewTextBoxColumn24.HeaderText = ""
+        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = ""
+        Me.DataGridViewTextBoxColumn25.HeaderText = "DataGridViewTextBoxColumn25"
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = ""
+        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'Label5
@@ -239,7 +239,7 @@ Partial Class Form240
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 11
-        Me.Label5.Text = ""
+        Me.Label5.Text = "Label5"
         '
         'Label9
         '
@@ -255,7 +255,7 @@ Partial Class Form240
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 13
-        Me.Button5.Text = "احتساب عمولة التطبيقات"
+        Me.Button5.Text = "Button5"
         '
         'DataGridView2
         '
@@ -269,117 +269,117 @@ Partial Class Form240
         '
         'Column8
         '
-        Me.Column8.HeaderText = "التاريخ"
+        Me.Column8.HeaderText = "Column8"
         Me.Column8.Name = "Column8"
         '
         'Column25
         '
-        Me.Column25.HeaderText = "عمولة التطبيق"
+        Me.Column25.HeaderText = "Column25"
         Me.Column25.Name = "Column25"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "الضريبة"
+        Me.Column5.HeaderText = "Column5"
         Me.Column5.Name = "Column5"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "الصافي"
+        Me.Column14.HeaderText = "Column14"
         Me.Column14.Name = "Column14"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "نقدي"
+        Me.Column11.HeaderText = "Column11"
         Me.Column11.Name = "Column11"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "بطاقة"
+        Me.Column1.HeaderText = "Column1"
         Me.Column1.Name = "Column1"
         '
         'Column13
         '
-        Me.Column13.HeaderText = "آجل"
+        Me.Column13.HeaderText = "Column13"
         Me.Column13.Name = "Column13"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "التطبيق"
+        Me.Column18.HeaderText = "Column18"
         Me.Column18.Name = "Column18"
         '
         'Column23
         '
-        Me.Column23.HeaderText = "الوقت"
+        Me.Column23.HeaderText = "Column23"
         Me.Column23.Name = "Column23"
         '
         'Column26
         '
-        Me.Column26.HeaderText = "النوع"
+        Me.Column26.HeaderText = "Column26"
         Me.Column26.Name = "Column26"
         '
         'Column19
         '
-        Me.Column19.HeaderText = "رقم الفاتورة"
+        Me.Column19.HeaderText = "Column19"
         Me.Column19.Name = "Column19"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "الحساب"
+        Me.Column6.HeaderText = "Column6"
         Me.Column6.Name = "Column6"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "البيان"
+        Me.Column15.HeaderText = "Column15"
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "المجموع"
+        Me.Column16.HeaderText = "Column16"
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "الحسم"
+        Me.Column17.HeaderText = "Column17"
         Me.Column17.Name = "Column17"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "طريقة الدفع"
+        Me.Column10.HeaderText = "Column10"
         Me.Column10.Name = "Column10"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "Column4"
         Me.Column4.Name = "Column4"
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "Column3"
         Me.Column3.Name = "Column3"
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "Column7"
         Me.Column7.Name = "Column7"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "Column9"
         Me.Column9.Name = "Column9"
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "Column2"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "Column12"
         Me.Column12.Name = "Column12"
         '
         'Column24
         '
-        Me.Column24.HeaderText = ""
+        Me.Column24.HeaderText = "Column24"
         Me.Column24.Name = "Column24"
         '
         'DataGridView1
@@ -394,17 +394,17 @@ Partial Class Form240
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = "طريقة الدفع"
+        Me.DataGridViewTextBoxColumn20.HeaderText = "Column20"
         Me.DataGridViewTextBoxColumn20.Name = "Column20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = "الحساب"
+        Me.DataGridViewTextBoxColumn21.HeaderText = "Column21"
         Me.DataGridViewTextBoxColumn21.Name = "Column21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = "المبلغ"
+        Me.DataGridViewTextBoxColumn22.HeaderText = "Column22"
         Me.DataGridViewTextBoxColumn22.Name = "Column22"
         '
         'ProgressBar1
@@ -476,7 +476,7 @@ Partial Class Form240
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 24
-        Me.Button1.Text = "من بداية السنة"
+        Me.Button1.Text = "Button1"
         '
         'Button4
         '
@@ -484,7 +484,7 @@ Partial Class Form240
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 25
-        Me.Button4.Text = "حتى الآن"
+        Me.Button4.Text = "Button4"
         '
         'Button2
         '
@@ -492,7 +492,7 @@ Partial Class Form240
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 26
-        Me.Button2.Text = "اليوم السابق"
+        Me.Button2.Text = "Button2"
         '
         'Button3
         '
@@ -500,7 +500,7 @@ Partial Class Form240
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 27
-        Me.Button3.Text = "اليوم التالي"
+        Me.Button3.Text = "Button3"
         '
         'Form240
         '
