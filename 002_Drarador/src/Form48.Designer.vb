@@ -158,7 +158,7 @@ Partial Class Form48
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 14
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = ""
         '
         'TabControl1
         '
@@ -176,7 +176,7 @@ Partial Class Form48
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Size = New System.Drawing.Size(0, 0)
         Me.TabPage7.TabIndex = 0
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = "التصاميم الصناعية"
         Me.TabPage7.UseVisualStyleBackColor = True
         '
         'TabPage2
@@ -186,7 +186,7 @@ Partial Class Form48
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(0, 0)
         Me.TabPage2.TabIndex = 1
-        Me.TabPage2.Text = "TabPage2"
+        Me.TabPage2.Text = "المجموعات"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'ToolStrip1
@@ -200,12 +200,12 @@ Partial Class Form48
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "جديد"
         '
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ImageList1
         '
