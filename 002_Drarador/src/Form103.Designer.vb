@@ -934,7 +934,7 @@ Partial Class Form103
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة الجدول"
         '
         'ToolStripComboBox4
         '
@@ -1166,7 +1166,7 @@ Partial Class Form103
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 24
-        Me.Label42.Text = ""
+        Me.Label42.Text = "دفعة مسجلة"
         '
         'PictureBox1
         '
@@ -1608,12 +1608,12 @@ Partial Class Form103
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "فئة السعر"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "السعر"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
@@ -1669,22 +1669,22 @@ Partial Class Form103
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "اسم العميل"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "جوال العميل"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "الرقم الضريبي"
         Me.ColumnHeader4.Width = 100
         '
         'PictureBox2
@@ -1706,12 +1706,12 @@ Partial Class Form103
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "المستودع"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "الكمية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
@@ -1997,7 +1997,7 @@ Partial Class Form103
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 81
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'Label78
         '
@@ -2213,27 +2213,27 @@ Partial Class Form103
         '
         'ColumnHeader48
         '
-        Me.ColumnHeader48.Text = ""
+        Me.ColumnHeader48.Text = "رقم المادة"
         Me.ColumnHeader48.Width = 100
         '
         'ColumnHeader49
         '
-        Me.ColumnHeader49.Text = ""
+        Me.ColumnHeader49.Text = "اسم المادة"
         Me.ColumnHeader49.Width = 100
         '
         'ColumnHeader50
         '
-        Me.ColumnHeader50.Text = ""
+        Me.ColumnHeader50.Text = "أدنى سعر بيع"
         Me.ColumnHeader50.Width = 100
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = ""
+        Me.ColumnHeader51.Text = "الإجمالي"
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
         '
-        Me.ColumnHeader31.Text = ""
+        Me.ColumnHeader31.Text = "الفرق"
         Me.ColumnHeader31.Width = 100
         '
         'Label91
@@ -2274,7 +2274,7 @@ Partial Class Form103
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 112
-        Me.Label93.Text = ""
+        Me.Label93.Text = "المدفوع أكبر من المتبقي"
         '
         'ListView5
         '
@@ -2289,17 +2289,17 @@ Partial Class Form103
         '
         'ColumnHeader32
         '
-        Me.ColumnHeader32.Text = ""
+        Me.ColumnHeader32.Text = "الجوال"
         Me.ColumnHeader32.Width = 100
         '
         'ColumnHeader33
         '
-        Me.ColumnHeader33.Text = ""
+        Me.ColumnHeader33.Text = "اسم العميل"
         Me.ColumnHeader33.Width = 100
         '
         'ColumnHeader35
         '
-        Me.ColumnHeader35.Text = ""
+        Me.ColumnHeader35.Text = "رقم البطاقة"
         Me.ColumnHeader35.Width = 100
         '
         'CheckBox6
@@ -2576,7 +2576,7 @@ Partial Class Form103
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 129
-        Me.Label32.Text = ""
+        Me.Label32.Text = "قيمة الضريبة"
         '
         'ComboBox15
         '
@@ -2591,7 +2591,7 @@ Partial Class Form103
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 131
-        Me.Label15.Text = ""
+        Me.Label15.Text = "حساب الضريبة"
         '
         'Label94
         '
@@ -2622,7 +2622,7 @@ Partial Class Form103
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 135
-        Me.Label16.Text = ""
+        Me.Label16.Text = "نوع المبيعات"
         '
         'TextBox30
         '
@@ -2702,7 +2702,7 @@ Partial Class Form103
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 145
-        Me.Button14.Text = ""
+        Me.Button14.Text = "عرض الشعار"
         '
         'PictureBox4
         '
@@ -2739,7 +2739,7 @@ Partial Class Form103
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 150
-        Me.Label107.Text = ""
+        Me.Label107.Text = "المدفوع"
         '
         'Label106
         '
@@ -2747,7 +2747,7 @@ Partial Class Form103
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 151
-        Me.Label106.Text = ""
+        Me.Label106.Text = "الإجمالي مع الضريبة"
         '
         'Label26
         '
@@ -2904,7 +2904,7 @@ Partial Class Form103
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 172
-        Me.Label47.Text = ""
+        Me.Label47.Text = "الصافي"
         '
         'Label23
         '
@@ -2912,7 +2912,7 @@ Partial Class Form103
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 173
-        Me.Label23.Text = ""
+        Me.Label23.Text = "قيمة الخصم"
         '
         'TextBox46
         '
@@ -2927,7 +2927,7 @@ Partial Class Form103
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 175
-        Me.Label33.Text = ""
+        Me.Label33.Text = "النسبة"
         '
         'Label109
         '
@@ -2935,7 +2935,7 @@ Partial Class Form103
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New System.Drawing.Size(120, 20)
         Me.Label109.TabIndex = 176
-        Me.Label109.Text = ""
+        Me.Label109.Text = "الحساب"
         '
         'ComboBox22
         '
@@ -3111,7 +3111,7 @@ Partial Class Form103
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column1
@@ -3201,12 +3201,12 @@ Partial Class Form103
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة العددية"
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "الوحدة العددية"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -3216,7 +3216,7 @@ Partial Class Form103
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -3296,7 +3296,7 @@ Partial Class Form103
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "الأوصاف"
         Me.Column25.Name = "Column25"
         '
         'Column21
@@ -3311,22 +3311,22 @@ Partial Class Form103
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الهدية"
         Me.Column14.Name = "Column14"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية العددية"
         Me.Column5.Name = "Column5"
         '
         'Column9
@@ -3341,22 +3341,22 @@ Partial Class Form103
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "العدد"
         Me.Column57.Name = "Column57"
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "قيمة الضريبة"
         Me.Column43.Name = "Column43"
         '
         'Column49
         '
-        Me.Column49.HeaderText = ""
+        Me.Column49.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column49.Name = "Column49"
         '
         'Column61
         '
-        Me.Column61.HeaderText = ""
+        Me.Column61.HeaderText = "السماكة"
         Me.Column61.Name = "Column61"
         '
         'TextBox3
@@ -3443,22 +3443,22 @@ Partial Class Form103
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = ""
+        Me.ColumnHeader9.Text = "م"
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = ""
+        Me.ColumnHeader10.Text = "رقم المادة"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.Text = "اسم المادة"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = ""
+        Me.ColumnHeader12.Text = "الكمية المستهلكة"
         Me.ColumnHeader12.Width = 100
         '
         'Button8
@@ -3482,7 +3482,7 @@ Partial Class Form103
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.Text = "م"
         Me.ColumnHeader13.Width = 100
         '
         'TextBox50
@@ -3516,7 +3516,7 @@ Partial Class Form103
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -3524,7 +3524,7 @@ Partial Class Form103
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -3532,7 +3532,7 @@ Partial Class Form103
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'ComboBox1
         '
@@ -3824,7 +3824,7 @@ Partial Class Form103
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 244
-        Me.Label46.Text = ""
+        Me.Label46.Text = "المتبقي"
         '
         'Label9
         '
@@ -3832,7 +3832,7 @@ Partial Class Form103
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 245
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'Panel6
         '

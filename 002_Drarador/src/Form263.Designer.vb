@@ -747,7 +747,7 @@ Partial Class Form263
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "الأوصاف"
         Me.Column25.Name = "Column25"
         '
         'Column12
@@ -772,22 +772,22 @@ Partial Class Form263
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column61
         '
-        Me.Column61.HeaderText = ""
+        Me.Column61.HeaderText = "السماكة"
         Me.Column61.Name = "Column61"
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "العدد"
         Me.Column57.Name = "Column57"
         '
         'Column3
@@ -797,7 +797,7 @@ Partial Class Form263
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الهدية"
         Me.Column14.Name = "Column14"
         '
         'Column4
@@ -807,7 +807,7 @@ Partial Class Form263
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column7
@@ -832,7 +832,7 @@ Partial Class Form263
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "قيمة الضريبة"
         Me.Column43.Name = "Column43"
         '
         'Column10
@@ -847,7 +847,7 @@ Partial Class Form263
         '
         'Column49
         '
-        Me.Column49.HeaderText = ""
+        Me.Column49.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column49.Name = "Column49"
         '
         'Column55
@@ -872,17 +872,17 @@ Partial Class Form263
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية العددية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة العددية"
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "الوحدة العددية"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -892,7 +892,7 @@ Partial Class Form263
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -1026,22 +1026,22 @@ Partial Class Form263
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = ""
+        Me.ColumnHeader9.Text = "م"
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = ""
+        Me.ColumnHeader10.Text = "رقم المادة"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.Text = "اسم المادة"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = ""
+        Me.ColumnHeader12.Text = "الكمية المستهلكة"
         Me.ColumnHeader12.Width = 100
         '
         'Button8
@@ -1065,57 +1065,57 @@ Partial Class Form263
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.Text = "م"
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "رقم المادة"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "اسم المادة"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = ""
+        Me.ColumnHeader16.Text = "الكمية المستهلكة"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = ""
+        Me.ColumnHeader17.Text = "الوحدة"
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = ""
+        Me.ColumnHeader18.Text = "الرصيد الافتتاحي"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = ""
+        Me.ColumnHeader19.Text = "الحد الأعلى للاستهلاك"
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = ""
+        Me.ColumnHeader20.Text = "سعر البيع"
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = ""
+        Me.ColumnHeader21.Text = "رصيد سعر البيع"
         Me.ColumnHeader21.Width = 100
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = ""
+        Me.ColumnHeader22.Text = "الرصيد"
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = ""
+        Me.ColumnHeader23.Text = "الإنتاج"
         Me.ColumnHeader23.Width = 100
         '
         'ComboBox1
@@ -1619,7 +1619,7 @@ Partial Class Form263
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة الجدول"
         '
         'ToolStripComboBox4
         '
@@ -1786,7 +1786,7 @@ Partial Class Form263
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 67
-        Me.Label42.Text = ""
+        Me.Label42.Text = "دفعة مسجلة"
         '
         'PictureBox1
         '
@@ -2213,12 +2213,12 @@ Partial Class Form263
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "فئة السعر"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "السعر"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
@@ -2250,12 +2250,12 @@ Partial Class Form263
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "المستودع"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "الكمية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
@@ -2541,7 +2541,7 @@ Partial Class Form263
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 121
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'Label78
         '
@@ -2757,27 +2757,27 @@ Partial Class Form263
         '
         'ColumnHeader48
         '
-        Me.ColumnHeader48.Text = ""
+        Me.ColumnHeader48.Text = "رقم المادة"
         Me.ColumnHeader48.Width = 100
         '
         'ColumnHeader49
         '
-        Me.ColumnHeader49.Text = ""
+        Me.ColumnHeader49.Text = "اسم المادة"
         Me.ColumnHeader49.Width = 100
         '
         'ColumnHeader50
         '
-        Me.ColumnHeader50.Text = ""
+        Me.ColumnHeader50.Text = "أدنى سعر بيع"
         Me.ColumnHeader50.Width = 100
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = ""
+        Me.ColumnHeader51.Text = "الإجمالي"
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
         '
-        Me.ColumnHeader31.Text = ""
+        Me.ColumnHeader31.Text = "الفرق"
         Me.ColumnHeader31.Width = 100
         '
         'Label91
@@ -2818,7 +2818,7 @@ Partial Class Form263
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 152
-        Me.Label93.Text = ""
+        Me.Label93.Text = "المدفوع أكبر من المتبقي"
         '
         'ListView5
         '
@@ -2833,17 +2833,17 @@ Partial Class Form263
         '
         'ColumnHeader32
         '
-        Me.ColumnHeader32.Text = ""
+        Me.ColumnHeader32.Text = "الجوال"
         Me.ColumnHeader32.Width = 100
         '
         'ColumnHeader33
         '
-        Me.ColumnHeader33.Text = ""
+        Me.ColumnHeader33.Text = "اسم العميل"
         Me.ColumnHeader33.Width = 100
         '
         'ColumnHeader35
         '
-        Me.ColumnHeader35.Text = ""
+        Me.ColumnHeader35.Text = "رقم البطاقة"
         Me.ColumnHeader35.Width = 100
         '
         'CheckBox6
@@ -2916,7 +2916,7 @@ Partial Class Form263
         '
         'Column53
         '
-        Me.Column53.HeaderText = ""
+        Me.Column53.HeaderText = "تحديد"
         Me.Column53.Name = "Column53"
         '
         'Column54
@@ -3103,7 +3103,7 @@ Partial Class Form263
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 172
-        Me.Label16.Text = ""
+        Me.Label16.Text = "نوع المبيعات"
         '
         'Column39
         '
@@ -3223,7 +3223,7 @@ Partial Class Form263
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 182
-        Me.Button14.Text = ""
+        Me.Button14.Text = "عرض الشعار"
         '
         'PictureBox4
         '
@@ -3260,7 +3260,7 @@ Partial Class Form263
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(120, 20)
         Me.Label107.TabIndex = 187
-        Me.Label107.Text = ""
+        Me.Label107.Text = "المدفوع"
         '
         'Label26
         '
@@ -3452,42 +3452,42 @@ Partial Class Form263
         '
         'ColumnHeader34
         '
-        Me.ColumnHeader34.Text = ""
+        Me.ColumnHeader34.Text = "م"
         Me.ColumnHeader34.Width = 100
         '
         'ColumnHeader36
         '
-        Me.ColumnHeader36.Text = ""
+        Me.ColumnHeader36.Text = "اسم العميل"
         Me.ColumnHeader36.Width = 100
         '
         'ColumnHeader37
         '
-        Me.ColumnHeader37.Text = ""
+        Me.ColumnHeader37.Text = "جوال العميل"
         Me.ColumnHeader37.Width = 100
         '
         'ColumnHeader38
         '
-        Me.ColumnHeader38.Text = ""
+        Me.ColumnHeader38.Text = "الرقم الضريبي"
         Me.ColumnHeader38.Width = 100
         '
         'ColumnHeader39
         '
-        Me.ColumnHeader39.Text = ""
+        Me.ColumnHeader39.Text = "البطاقة"
         Me.ColumnHeader39.Width = 100
         '
         'ColumnHeader40
         '
-        Me.ColumnHeader40.Text = ""
+        Me.ColumnHeader40.Text = "تاريخ الاضافة"
         Me.ColumnHeader40.Width = 100
         '
         'ColumnHeader41
         '
-        Me.ColumnHeader41.Text = ""
+        Me.ColumnHeader41.Text = "العنوان"
         Me.ColumnHeader41.Width = 100
         '
         'ColumnHeader42
         '
-        Me.ColumnHeader42.Text = ""
+        Me.ColumnHeader42.Text = "رقم العميل"
         Me.ColumnHeader42.Width = 100
         '
         'DateTimePicker1
@@ -3543,7 +3543,7 @@ Partial Class Form263
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 217
-        Me.Label46.Text = ""
+        Me.Label46.Text = "المتبقي"
         '
         'ToolStrip1
         '
@@ -3671,7 +3671,7 @@ Partial Class Form263
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 222
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'RadioButton1
         '
@@ -3808,7 +3808,7 @@ Partial Class Form263
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 234
-        Me.Button17.Text = ""
+        Me.Button17.Text = "خصم الزيادة"
         '
         'Button20
         '
@@ -3816,7 +3816,7 @@ Partial Class Form263
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 235
-        Me.Button20.Text = ""
+        Me.Button20.Text = "خصم الزيادة"
         '
         'Button19
         '
@@ -3824,7 +3824,7 @@ Partial Class Form263
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 236
-        Me.Button19.Text = ""
+        Me.Button19.Text = "خصم الزيادة"
         '
         'Button18
         '
@@ -3832,7 +3832,7 @@ Partial Class Form263
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 237
-        Me.Button18.Text = ""
+        Me.Button18.Text = "خصم الزيادة"
         '
         'DataGridViewTextBoxColumn50
         '
@@ -3931,7 +3931,7 @@ Partial Class Form263
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -3939,7 +3939,7 @@ Partial Class Form263
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -3947,7 +3947,7 @@ Partial Class Form263
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'ToolTip1
         '
