@@ -517,7 +517,7 @@ Partial Class Form115
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -525,7 +525,7 @@ Partial Class Form115
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -533,7 +533,7 @@ Partial Class Form115
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'PictureBox2
         '
@@ -641,27 +641,27 @@ Partial Class Form115
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "الصورة"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "الرقم"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "الحساب"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "اسم الملف"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = ""
+        Me.ColumnHeader7.Text = "رقم المستند"
         Me.ColumnHeader7.Width = 100
         '
         'ButtonX5
@@ -829,12 +829,12 @@ Partial Class Form115
         '
         'Column56
         '
-        Me.Column56.HeaderText = ""
+        Me.Column56.HeaderText = "المدين"
         Me.Column56.Name = "Column56"
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "الدائن"
         Me.Column57.Name = "Column57"
         '
         'Column59
@@ -1020,7 +1020,7 @@ Partial Class Form115
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 41
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'ComboBox3
         '
@@ -1042,7 +1042,7 @@ Partial Class Form115
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 44
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'RadioButton1
         '
@@ -1645,12 +1645,12 @@ Partial Class Form115
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية العددية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة العددية"
         Me.Column6.Name = "Column6"
         '
         'Column7
@@ -1670,12 +1670,12 @@ Partial Class Form115
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "نسبة الضريبة"
         Me.Column21.Name = "Column21"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "قيمة الضريبة"
         Me.Column20.Name = "Column20"
         '
         'Column10
@@ -1685,17 +1685,17 @@ Partial Class Form115
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "السعر شامل الضريبة"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column23.Name = "Column23"
         '
         'Column24
         '
-        Me.Column24.HeaderText = ""
+        Me.Column24.HeaderText = "نوع الضريبة"
         Me.Column24.Name = "Column24"
         '
         'Column11
@@ -1790,7 +1790,7 @@ Partial Class Form115
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "الرمز البديل"
         Me.Column25.Name = "Column25"
         '
         'Column1
@@ -1810,22 +1810,22 @@ Partial Class Form115
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "الأوصاف"
         Me.Column18.Name = "Column18"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الخيارات"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -1840,7 +1840,7 @@ Partial Class Form115
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الهدية"
         Me.Column14.Name = "Column14"
         '
         'DataGridViewTextBoxColumn48
@@ -2171,47 +2171,47 @@ Partial Class Form115
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = ""
+        Me.ColumnHeader22.Text = "رقم المادة"
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.Text = "اسم المادة"
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "الرصيد الحالي"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "الكمية المدخلة"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = ""
+        Me.ColumnHeader16.Text = "الرصيد بعد الإدخال"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = ""
+        Me.ColumnHeader17.Text = "الحد الأعلى"
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = ""
+        Me.ColumnHeader18.Text = "الحد الأدنى"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = ""
+        Me.ColumnHeader19.Text = "الفرق"
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = ""
+        Me.ColumnHeader23.Text = "الوحدة"
         Me.ColumnHeader23.Width = 100
         '
         'ListView2
@@ -2381,12 +2381,12 @@ Partial Class Form115
         '
         'Column53
         '
-        Me.Column53.HeaderText = ""
+        Me.Column53.HeaderText = "تحديد"
         Me.Column53.Name = "Column53"
         '
         'Column44
         '
-        Me.Column44.HeaderText = ""
+        Me.Column44.HeaderText = "الرمز البديل"
         Me.Column44.Name = "Column44"
         '
         'Column54
@@ -2563,7 +2563,7 @@ Partial Class Form115
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 136
-        Me.Label25.Text = ""
+        Me.Label25.Text = "قيمة الضريبة"
         '
         'ComboBox11
         '
@@ -2578,7 +2578,7 @@ Partial Class Form115
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 138
-        Me.Label32.Text = ""
+        Me.Label32.Text = "حساب الضريبة"
         '
         'Label39
         '
