@@ -608,7 +608,7 @@ Partial Class Form67
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(600, 80)
         Me.GroupBox23.TabIndex = 26
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -792,12 +792,12 @@ Partial Class Form67
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "الرقم"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "الاسم"
         Me.ColumnHeader2.Width = 100
         '
         'Button17
@@ -994,7 +994,7 @@ Partial Class Form67
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 66
-        Me.Label50.Text = ""
+        Me.Label50.Text = "نسبة الخصم %"
         '
         'TextBox10
         '
@@ -1296,7 +1296,7 @@ Partial Class Form67
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column7
@@ -1316,12 +1316,12 @@ Partial Class Form67
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "نسبة الضريبة"
         Me.Column16.Name = "Column16"
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "قيمة الضريبة"
         Me.Column18.Name = "Column18"
         '
         'Column10
@@ -1341,17 +1341,17 @@ Partial Class Form67
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "رقم القسم"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "القسم"
         Me.Column6.Name = "Column6"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "طابعة القسم"
         Me.Column11.Name = "Column11"
         '
         'Column14
@@ -1366,12 +1366,12 @@ Partial Class Form67
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "نوع الضريبة"
         Me.Column23.Name = "Column23"
         '
         'Column24
@@ -1704,17 +1704,17 @@ Partial Class Form67
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "رقم البطاقة"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "الجوال"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "اسم العميل"
         Me.ColumnHeader5.Width = 100
         '
         'PictureBox9
@@ -1756,7 +1756,7 @@ Partial Class Form67
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "الفرع"
         '
         'ToolStripComboBox1
         '
@@ -1771,7 +1771,7 @@ Partial Class Form67
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel3
         '
@@ -1791,7 +1791,7 @@ Partial Class Form67
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "عدد المواد"
         '
         'ToolStripLabel6
         '
@@ -1806,7 +1806,7 @@ Partial Class Form67
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المعدل"
         '
         'ToolStripLabel9
         '
@@ -1836,7 +1836,7 @@ Partial Class Form67
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = ""
+        Me.ToolStripLabel7.Text = "المستودع"
         '
         'ToolStripComboBox4
         '
@@ -1856,7 +1856,7 @@ Partial Class Form67
         'ToolStripLabel10
         '
         Me.ToolStripLabel10.Name = "ToolStripLabel10"
-        Me.ToolStripLabel10.Text = ""
+        Me.ToolStripLabel10.Text = "الصندوق"
         '
         'ToolStripComboBox6
         '
@@ -1884,7 +1884,7 @@ Partial Class Form67
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 79
-        Me.Label31.Text = ""
+        Me.Label31.Text = "الضريبة"
         '
         'Button31
         '
