@@ -417,7 +417,7 @@ Partial Class Form130
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 16
-        Me.Label125.Text = ""
+        Me.Label125.Text = "حساب المبيعات"
         '
         'Label126
         '
@@ -425,7 +425,7 @@ Partial Class Form130
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 17
-        Me.Label126.Text = ""
+        Me.Label126.Text = "حساب الخصم"
         '
         'ProgressBar1
         '
@@ -700,47 +700,47 @@ Partial Class Form130
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = ""
+        Me.ColumnHeader22.Text = "رقم المادة"
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.Text = "اسم المادة"
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "الرصيد الحالي"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "الكمية المطلوبة"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = ""
+        Me.ColumnHeader16.Text = "الرصيد بعد الإخراج"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = ""
+        Me.ColumnHeader17.Text = "الحد الأعلى"
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = ""
+        Me.ColumnHeader18.Text = "الحد الأدنى"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = ""
+        Me.ColumnHeader19.Text = "الفرق"
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = ""
+        Me.ColumnHeader23.Text = "الوحدة"
         Me.ColumnHeader23.Width = 100
         '
         'ListView2
@@ -755,32 +755,32 @@ Partial Class Form130
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = ""
+        Me.ColumnHeader20.Text = "رقم المادة"
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = ""
+        Me.ColumnHeader9.Text = "اسم المادة"
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = ""
+        Me.ColumnHeader10.Text = "الرصيد الحالي"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.Text = "الكمية المطلوبة"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = ""
+        Me.ColumnHeader12.Text = "الرصيد بعد الإخراج"
         Me.ColumnHeader12.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = ""
+        Me.ColumnHeader21.Text = "الوحدة"
         Me.ColumnHeader21.Width = 100
         '
         'ToolStrip1
@@ -822,7 +822,7 @@ Partial Class Form130
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -852,7 +852,7 @@ Partial Class Form130
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel3
         '
@@ -1006,22 +1006,22 @@ Partial Class Form130
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "العرض"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "الارتفاع"
         Me.Column13.Name = "Column13"
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "عدد القطع"
         Me.Column22.Name = "Column22"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "العدد"
         Me.Column21.Name = "Column21"
         '
         'Column3
@@ -1041,7 +1041,7 @@ Partial Class Form130
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "نوع الفتح"
         Me.Column14.Name = "Column14"
         '
         'Column18
@@ -1056,12 +1056,12 @@ Partial Class Form130
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "رمز النوع"
         Me.Column16.Name = "Column16"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "النوع"
         Me.Column20.Name = "Column20"
         '
         'Column17
@@ -1081,12 +1081,12 @@ Partial Class Form130
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "رقم المادة"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الخيار"
         Me.Column6.Name = "Column6"
         '
         'Column8
@@ -1377,22 +1377,22 @@ Partial Class Form130
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "رقم المادة"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "اسم المادة"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "الوصف"
         Me.ColumnHeader4.Width = 100
         '
         'Label44
@@ -1602,12 +1602,12 @@ Partial Class Form130
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = ""
+        Me.ColumnHeader7.Text = "فئة السعر"
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = ""
+        Me.ColumnHeader8.Text = "السعر"
         Me.ColumnHeader8.Width = 100
         '
         'ListView5
@@ -1622,12 +1622,12 @@ Partial Class Form130
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "البيان"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "المساحة"
         Me.ColumnHeader6.Width = 100
         '
         'TextBox15
