@@ -348,47 +348,47 @@ Partial Class Form217
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Text = ""
+        Me.ColumnHeader22.Text = "رقم المادة"
         Me.ColumnHeader22.Width = 100
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.Text = "اسم المادة"
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "الرصيد الحالي"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "الكمية"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = ""
+        Me.ColumnHeader16.Text = "الرصيد بعد الإخراج"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = ""
+        Me.ColumnHeader17.Text = "الحد الأعلى"
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = ""
+        Me.ColumnHeader18.Text = "الحد الأدنى"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = ""
+        Me.ColumnHeader19.Text = "الفرق"
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader23
         '
-        Me.ColumnHeader23.Text = ""
+        Me.ColumnHeader23.Text = "الوحدة"
         Me.ColumnHeader23.Width = 100
         '
         'ListView2
@@ -404,32 +404,32 @@ Partial Class Form217
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = ""
+        Me.ColumnHeader20.Text = "رقم المادة"
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = ""
+        Me.ColumnHeader9.Text = "اسم المادة"
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = ""
+        Me.ColumnHeader10.Text = "الرصيد الحالي"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.Text = "الكمية"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = ""
+        Me.ColumnHeader12.Text = "الرصيد بعد الإخراج"
         Me.ColumnHeader12.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = ""
+        Me.ColumnHeader21.Text = "الوحدة"
         Me.ColumnHeader21.Width = 100
         '
         'ToolStrip2
@@ -443,7 +443,7 @@ Partial Class Form217
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -488,7 +488,7 @@ Partial Class Form217
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel3
         '
@@ -564,12 +564,12 @@ Partial Class Form217
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column3
@@ -584,7 +584,7 @@ Partial Class Form217
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column7
@@ -614,7 +614,7 @@ Partial Class Form217
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -1287,7 +1287,7 @@ Partial Class Form217
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 60
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -1295,7 +1295,7 @@ Partial Class Form217
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 61
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -1303,7 +1303,7 @@ Partial Class Form217
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 62
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'Process2
         '
