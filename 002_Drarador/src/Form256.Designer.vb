@@ -256,7 +256,7 @@ Partial Class Form256
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "رقم الإذن"
         '
         'ToolStripButton6
         '
@@ -286,7 +286,7 @@ Partial Class Form256
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = ""
+        Me.ToolStripLabel3.Text = "المستخدم"
         '
         'ToolStripLabel4
         '
@@ -296,7 +296,7 @@ Partial Class Form256
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "إذن جديد"
         '
         'ToolStrip1
         '
@@ -339,7 +339,7 @@ Partial Class Form256
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = ""
+        Me.ToolStripLabel6.Text = "الفرع"
         '
         'ToolStripComboBox2
         '
@@ -354,7 +354,7 @@ Partial Class Form256
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المعدل"
         '
         'ToolStripLabel9
         '
@@ -403,37 +403,37 @@ Partial Class Form256
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "البيان"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "الكمية"
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "السعر"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "الإجمالي"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "قيمة الضريبة"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "السعر شامل الضريبة"
         Me.Column6.Name = "Column6"
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column7.Name = "Column7"
         '
         'DataGridViewTextBoxColumn7
@@ -447,7 +447,7 @@ Partial Class Form256
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 7
-        Me.Label106.Text = ""
+        Me.Label106.Text = "الإجمالي مع الضريبة"
         '
         'Label26
         '
@@ -486,7 +486,7 @@ Partial Class Form256
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 12
-        Me.Label32.Text = ""
+        Me.Label32.Text = "الضريبة"
         '
         'ComboBox21
         '
@@ -971,7 +971,7 @@ Partial Class Form256
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 68
-        Me.Label8.Text = ""
+        Me.Label8.Text = "نوع المشتريات"
         '
         'ComboBox4
         '
@@ -994,7 +994,7 @@ Partial Class Form256
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 71
-        Me.Label9.Text = ""
+        Me.Label9.Text = "نوع المستند"
         '
         'ComboBox5
         '
@@ -1025,7 +1025,7 @@ Partial Class Form256
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 75
-        Me.RadioButton2.Text = ""
+        Me.RadioButton2.Text = "مستندان"
         '
         'RadioButton1
         '
@@ -1033,7 +1033,7 @@ Partial Class Form256
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 76
-        Me.RadioButton1.Text = ""
+        Me.RadioButton1.Text = "مستند واحد"
         '
         'Panel4
         '
@@ -1080,7 +1080,7 @@ Partial Class Form256
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 82
-        Me.Label10.Text = ""
+        Me.Label10.Text = "رقم المستند"
         '
         'TextBox6
         '
@@ -1095,7 +1095,7 @@ Partial Class Form256
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 84
-        Me.RadioButton3.Text = ""
+        Me.RadioButton3.Text = "بدون ربط"
         '
         'Form256
         '
