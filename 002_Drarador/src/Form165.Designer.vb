@@ -419,7 +419,7 @@ Partial Class Form165
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 20
-        Me.Label44.Text = ""
+        Me.Label44.Text = "مطابق"
         '
         'Label45
         '
@@ -427,7 +427,7 @@ Partial Class Form165
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 21
-        Me.Label45.Text = ""
+        Me.Label45.Text = "غير مطابق"
         '
         'Label46
         '
@@ -435,7 +435,7 @@ Partial Class Form165
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 22
-        Me.Label46.Text = ""
+        Me.Label46.Text = "غير مطابق"
         '
         'Label47
         '
@@ -443,7 +443,7 @@ Partial Class Form165
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 23
-        Me.Label47.Text = ""
+        Me.Label47.Text = "مطابق"
         '
         'Label48
         '
@@ -451,7 +451,7 @@ Partial Class Form165
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 24
-        Me.Label48.Text = ""
+        Me.Label48.Text = "غير مطابق"
         '
         'Label49
         '
@@ -459,7 +459,7 @@ Partial Class Form165
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 25
-        Me.Label49.Text = ""
+        Me.Label49.Text = "مطابق"
         '
         'ToolStrip1
         '
@@ -540,7 +540,7 @@ Partial Class Form165
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "حسب التاريخ"
         '
         'ComboBox6
         '
@@ -577,7 +577,7 @@ Partial Class Form165
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 39
-        Me.CheckBox8.Text = ""
+        Me.CheckBox8.Text = "حسب الفترة"
         '
         'DateTimePicker3
         '
