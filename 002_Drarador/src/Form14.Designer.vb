@@ -280,7 +280,7 @@ Partial Class Form14
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 8
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -321,7 +321,7 @@ Partial Class Form14
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 13
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "إدارة الحسابات"
         '
         'Label84
         '
@@ -696,7 +696,7 @@ Partial Class Form14
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 59
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "حذف السند"
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -731,7 +731,7 @@ Partial Class Form14
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
         Me.GroupBox2.TabIndex = 62
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -827,7 +827,7 @@ Partial Class Form14
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 72
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -926,7 +926,7 @@ Partial Class Form14
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 76
-        Me.Label44.Text = ""
+        Me.Label44.Text = "عرض الحسابات"
         '
         'Label1
         '
@@ -1015,7 +1015,7 @@ Partial Class Form14
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox5.TabIndex = 87
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label50
@@ -1032,7 +1032,7 @@ Partial Class Form14
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 1
-        Me.Button10.Text = ""
+        Me.Button10.Text = "إغلاق"
         '
         'Label48
         '
@@ -1056,7 +1056,7 @@ Partial Class Form14
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 90
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "إضافة السند"
         Me.GroupBox6.Visible = False
         '
         'Label39
@@ -1097,7 +1097,7 @@ Partial Class Form14
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 95
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تخزين التعديلات"
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -1114,7 +1114,7 @@ Partial Class Form14
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 97
-        Me.Label55.Text = ""
+        Me.Label55.Text = "نعم"
         '
         'Label56
         '
@@ -1138,7 +1138,7 @@ Partial Class Form14
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 100
-        Me.Label58.Text = ""
+        Me.Label58.Text = "لا"
         '
         'ListBox4
         '
@@ -1168,7 +1168,7 @@ Partial Class Form14
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 104
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Button3
@@ -1177,7 +1177,7 @@ Partial Class Form14
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 0
-        Me.Button3.Text = ""
+        Me.Button3.Text = "إضافة الحساب"
         '
         'Label59
         '
@@ -1185,7 +1185,7 @@ Partial Class Form14
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 105
-        Me.Label59.Text = ""
+        Me.Label59.Text = "إغلاق"
         '
         'Label60
         '
@@ -1238,7 +1238,7 @@ Partial Class Form14
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 112
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
@@ -1247,7 +1247,7 @@ Partial Class Form14
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 113
-        Me.Label72.Text = ""
+        Me.Label72.Text = "إغلاق"
         '
         'Label68
         '
@@ -1319,7 +1319,7 @@ Partial Class Form14
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 122
-        Me.Label63.Text = ""
+        Me.Label63.Text = "تجاهل وتعديل"
         '
         'Label73
         '
@@ -1343,7 +1343,7 @@ Partial Class Form14
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 125
-        Me.Button1.Text = ""
+        Me.Button1.Text = "تجاهل وتعديل"
         '
         'Button2
         '
@@ -1351,7 +1351,7 @@ Partial Class Form14
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 126
-        Me.Button2.Text = ""
+        Me.Button2.Text = "إغلاق"
         '
         'Button4
         '
@@ -1359,7 +1359,7 @@ Partial Class Form14
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 127
-        Me.Button4.Text = ""
+        Me.Button4.Text = "إغلاق"
         '
         'Button5
         '
@@ -1367,7 +1367,7 @@ Partial Class Form14
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 128
-        Me.Button5.Text = ""
+        Me.Button5.Text = "نعم"
         '
         'Button6
         '
@@ -1375,7 +1375,7 @@ Partial Class Form14
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 129
-        Me.Button6.Text = ""
+        Me.Button6.Text = "إغلاق"
         '
         'Button7
         '
@@ -1383,7 +1383,7 @@ Partial Class Form14
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 130
-        Me.Button7.Text = ""
+        Me.Button7.Text = "لا"
         '
         'Button8
         '
@@ -1391,7 +1391,7 @@ Partial Class Form14
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 131
-        Me.Button8.Text = ""
+        Me.Button8.Text = "تجاهل وإضافة"
         '
         'Button9
         '
