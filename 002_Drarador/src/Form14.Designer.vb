@@ -321,7 +321,7 @@ Partial Class Form14
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 13
-        Me.GroupBox12.Text = "إدارة الحسابات"
+        Me.GroupBox12.Text = "حساب غير معرف"
         '
         'Label84
         '

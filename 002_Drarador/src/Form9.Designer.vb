@@ -266,7 +266,7 @@ Partial Class Form9
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 2
-        Me.Button17.Text = ""
+        Me.Button17.Text = "إغلاق"
         '
         'Button18
         '
@@ -289,7 +289,7 @@ Partial Class Form9
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 5
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -362,7 +362,7 @@ Partial Class Form9
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 14
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -403,7 +403,7 @@ Partial Class Form9
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 19
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "حساب غير معرف"
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -468,7 +468,7 @@ Partial Class Form9
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 27
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "إضافة السند"
         Me.GroupBox6.Visible = False
         '
         'Label30
@@ -509,7 +509,7 @@ Partial Class Form9
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 32
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تخزين التعديلات"
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -579,7 +579,7 @@ Partial Class Form9
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 41
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Label59
@@ -635,7 +635,7 @@ Partial Class Form9
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox10.TabIndex = 48
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label63
@@ -1003,7 +1003,7 @@ Partial Class Form9
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 92
-        Me.Label94.Text = ""
+        Me.Label94.Text = "هذا السند محذوف أو غير موجود"
         '
         'Label17
         '
@@ -1224,7 +1224,7 @@ Partial Class Form9
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 120
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "حذف السند"
         Me.GroupBox1.Visible = False
         '
         'Label37
@@ -1258,7 +1258,7 @@ Partial Class Form9
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox2.TabIndex = 123
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -1361,7 +1361,7 @@ Partial Class Form9
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 135
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1553,7 +1553,7 @@ Partial Class Form9
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 150
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label50
