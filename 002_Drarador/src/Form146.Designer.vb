@@ -129,7 +129,7 @@
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "حفظ"
         '
         'ToolStripButton3
         '
@@ -152,7 +152,7 @@
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -182,7 +182,7 @@
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel3
         '
@@ -192,7 +192,7 @@
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "أمر تسليم جديد"
         '
         'ToolStripLabel4
         '
@@ -207,7 +207,7 @@
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = ""
+        Me.ToolStripLabel6.Text = "الفرع"
         '
         'ToolStripComboBox2
         '
@@ -301,7 +301,7 @@
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "الوحدة"
         Me.Column8.Name = "Column8"
         '
         'Column4
@@ -755,7 +755,7 @@
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox23.TabIndex = 57
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
