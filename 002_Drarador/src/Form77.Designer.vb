@@ -391,7 +391,7 @@ Partial Class Form77
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 4
-        Me.Button10.Text = ""
+        Me.Button10.Text = "حقول إضافية"
         '
         'GroupPanel2
         '
@@ -400,7 +400,7 @@ Partial Class Form77
         Me.GroupPanel2.Name = "GroupPanel2"
         Me.GroupPanel2.Size = New System.Drawing.Size(112, 62)
         Me.GroupPanel2.TabIndex = 5
-        Me.GroupPanel2.Text = ""
+        Me.GroupPanel2.Text = "حقول إضافية"
         Me.GroupPanel2.Visible = False
         '
         'ButtonX1
@@ -409,7 +409,7 @@ Partial Class Form77
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = ""
+        Me.ButtonX1.Text = "إغلاق"
         '
         'ComboBox6
         '
@@ -498,7 +498,7 @@ Partial Class Form77
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 17
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -506,7 +506,7 @@ Partial Class Form77
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 18
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'Label29
         '
@@ -581,7 +581,7 @@ Partial Class Form77
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الإجمالي"
         Me.Column5.Name = "Column5"
         '
         'Column9
@@ -611,17 +611,17 @@ Partial Class Form77
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = ""
+        Me.DataGridViewTextBoxColumn8.HeaderText = "العملة"
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = ""
+        Me.DataGridViewTextBoxColumn9.HeaderText = "رقم العملة"
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = ""
+        Me.DataGridViewTextBoxColumn10.HeaderText = "الحساب"
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         '
         'DataGridViewTextBoxColumn11
@@ -676,7 +676,7 @@ Partial Class Form77
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "المبلغ"
         Me.Column6.Name = "Column6"
         '
         'Column7
@@ -916,7 +916,7 @@ Partial Class Form77
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 41
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'Label11
         '
@@ -1101,7 +1101,7 @@ Partial Class Form77
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المعدل"
         '
         'ToolStripLabel9
         '
@@ -1197,7 +1197,7 @@ Partial Class Form77
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 61
-        Me.Label20.Text = ""
+        Me.Label20.Text = "عرض الحسابات"
         '
         'GroupBox9
         '
@@ -1340,7 +1340,7 @@ Partial Class Form77
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(216, 123)
         Me.GroupBox2.TabIndex = 79
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "اختيار العملة"
         Me.GroupBox2.Visible = False
         '
         'ListBox1
