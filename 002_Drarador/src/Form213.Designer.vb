@@ -161,7 +161,7 @@ Partial Class Form213
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 3
-        Me.Label11.Text = ""
+        Me.Label11.Text = "عرض العقود"
         '
         'TextBox4
         '
@@ -216,7 +216,7 @@ Partial Class Form213
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 10
-        Me.Label25.Text = ""
+        Me.Label25.Text = "عرض العقود"
         '
         'ListView1
         '
@@ -231,12 +231,12 @@ Partial Class Form213
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "الاسم"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "الشركة"
         Me.ColumnHeader2.Width = 100
         '
         'ListView2
@@ -252,22 +252,22 @@ Partial Class Form213
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "الاسم"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "الشركة"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "رقم العقد"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "تاريخ الانتهاء"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
@@ -688,7 +688,7 @@ Partial Class Form213
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox7.TabIndex = 44
-        Me.CheckBox7.Text = ""
+        Me.CheckBox7.Text = "إرسال نسخة للعميل"
         '
         'DateTimePicker2
         '
@@ -709,7 +709,7 @@ Partial Class Form213
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "الاختبار"
         Me.Column1.Name = "Column1"
         '
         'Column2
@@ -729,7 +729,7 @@ Partial Class Form213
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "ملاحظات"
         Me.Column5.Name = "Column5"
         '
         'DataGridView1
@@ -744,7 +744,7 @@ Partial Class Form213
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "الاختبار"
         Me.Column10.Name = "Column10"
         '
         'Column11
@@ -764,7 +764,7 @@ Partial Class Form213
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "ملاحظات"
         Me.Column14.Name = "Column14"
         '
         'DataGridViewTextBoxColumn1
@@ -825,7 +825,7 @@ Partial Class Form213
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "تقرير جديد"
         '
         'ToolStripButton7
         '
@@ -868,7 +868,7 @@ Partial Class Form213
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = ""
+        Me.ToolStripButton5.Text = "الاختبارات الافتراضية"
         '
         'ToolStripButton11
         '
