@@ -416,7 +416,7 @@ Partial Class Form241
         '
         'Column44
         '
-        Me.Column44.HeaderText = ""
+        Me.Column44.HeaderText = "الرمز البديل"
         Me.Column44.Name = "Column44"
         '
         'CheckBox2
@@ -707,7 +707,7 @@ Partial Class Form241
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة"
         '
         'ToolStripButton10
         '
@@ -734,7 +734,7 @@ Partial Class Form241
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 26
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'Label9
         '
@@ -742,7 +742,7 @@ Partial Class Form241
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 27
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'ComboBox19
         '
@@ -787,7 +787,7 @@ Partial Class Form241
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 33
-        Me.Label32.Text = ""
+        Me.Label32.Text = "حساب الضريبة"
         '
         'ComboBox11
         '
@@ -838,7 +838,7 @@ Partial Class Form241
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 40
-        Me.Label25.Text = ""
+        Me.Label25.Text = "قيمة الضريبة"
         '
         'DateTimePicker2
         '
@@ -876,7 +876,7 @@ Partial Class Form241
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "الرمز البديل"
         Me.Column25.Name = "Column25"
         '
         'Column2
@@ -891,32 +891,32 @@ Partial Class Form241
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "الأوصاف"
         Me.Column18.Name = "Column18"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الهدية"
         Me.Column14.Name = "Column14"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية العددية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة العددية"
         Me.Column6.Name = "Column6"
         '
         'Column7
@@ -936,7 +936,7 @@ Partial Class Form241
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "نسبة الضريبة"
         Me.Column21.Name = "Column21"
         '
         'Column10
@@ -946,7 +946,7 @@ Partial Class Form241
         '
         'Column24
         '
-        Me.Column24.HeaderText = ""
+        Me.Column24.HeaderText = "نوع الضريبة"
         Me.Column24.Name = "Column24"
         '
         'Column11
@@ -956,7 +956,7 @@ Partial Class Form241
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الخيارات"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -966,12 +966,12 @@ Partial Class Form241
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "السعر شامل الضريبة"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column23.Name = "Column23"
         '
         'Column28
@@ -981,7 +981,7 @@ Partial Class Form241
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "قيمة الضريبة"
         Me.Column20.Name = "Column20"
         '
         'Column1
