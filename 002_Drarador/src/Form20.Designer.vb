@@ -275,7 +275,7 @@ Partial Class Form20
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox11.TabIndex = 6
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حذف السند"
         Me.GroupBox11.Visible = False
         '
         'Label56
@@ -523,7 +523,7 @@ Partial Class Form20
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 32
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "إضافة السند"
         Me.GroupBox5.Visible = False
         '
         'Label33
@@ -541,7 +541,7 @@ Partial Class Form20
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox6.TabIndex = 33
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تخزين التعديلات"
         Me.GroupBox6.Visible = False
         '
         'Label37
@@ -615,7 +615,7 @@ Partial Class Form20
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 41
-        Me.GroupBox4.Text = ""
+        Me.GroupBox4.Text = "تنبيه"
         Me.GroupBox4.Visible = False
         '
         'Label30
@@ -674,7 +674,7 @@ Partial Class Form20
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox2.TabIndex = 47
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "بحث عن حساب"
         Me.GroupBox2.Visible = False
         '
         'TextBox5
@@ -721,7 +721,7 @@ Partial Class Form20
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 51
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "حساب جديد"
         Me.GroupBox7.Visible = False
         '
         'Label42
@@ -798,7 +798,7 @@ Partial Class Form20
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 61
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "القيد غير متوازن"
         Me.GroupBox8.Visible = False
         '
         'Button2
@@ -839,7 +839,7 @@ Partial Class Form20
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 65
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "إضافة حساب"
         Me.GroupBox9.Visible = False
         '
         'Label49
@@ -999,7 +999,7 @@ Partial Class Form20
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 85
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
         '
         'Label77
