@@ -294,7 +294,7 @@ Partial Class Form96
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 4
-        Me.Label9.Text = ""
+        Me.Label9.Text = "عرض الحسابات"
         '
         'Label13
         '
@@ -648,22 +648,22 @@ Partial Class Form96
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = "رقم السند"
+        Me.DataGridViewTextBoxColumn9.HeaderText = "العملة"
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = "نوع السند"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "سعر الصرف"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "نوع السند"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "رقم السند"
         Me.Column13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn2
@@ -702,7 +702,7 @@ Partial Class Form96
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 41
-        Me.CheckBox4.Text = ""
+        Me.CheckBox4.Text = "حسب العملة"
         '
         'ContextMenuStrip1
         '
