@@ -234,7 +234,7 @@ Partial Class Form98
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox2.TabIndex = 9
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "بحث عن حساب"
         Me.GroupBox2.Visible = False
         '
         'TextBox5
@@ -258,7 +258,7 @@ Partial Class Form98
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 10
-        Me.GroupBox4.Text = ""
+        Me.GroupBox4.Text = "تنبيه"
         Me.GroupBox4.Visible = False
         '
         'Label30
@@ -276,7 +276,7 @@ Partial Class Form98
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 11
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "إضافة السند"
         Me.GroupBox5.Visible = False
         '
         'Label33
@@ -330,7 +330,7 @@ Partial Class Form98
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 17
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
         '
         'Button19
@@ -355,7 +355,7 @@ Partial Class Form98
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox6.TabIndex = 20
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تخزين التعديلات"
         Me.GroupBox6.Visible = False
         '
         'Label37
@@ -373,7 +373,7 @@ Partial Class Form98
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox8.TabIndex = 21
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "القيد غير متوازن"
         Me.GroupBox8.Visible = False
         '
         'Button2
@@ -469,7 +469,7 @@ Partial Class Form98
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox11.TabIndex = 32
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حذف السند"
         Me.GroupBox11.Visible = False
         '
         'Label56
@@ -610,7 +610,7 @@ Partial Class Form98
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(216, 123)
         Me.GroupBox13.TabIndex = 49
-        Me.GroupBox13.Text = ""
+        Me.GroupBox13.Text = "اختيار العملة"
         Me.GroupBox13.Visible = False
         '
         'ListBox9
@@ -647,7 +647,7 @@ Partial Class Form98
         'MenuItem8
         '
         Me.MenuItem8.Index = 4
-        Me.MenuItem8.Text = ""
+        Me.MenuItem8.Text = "اختيار العملة"
         '
         'MenuItem5
         '
@@ -758,7 +758,7 @@ Partial Class Form98
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 62
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "حساب جديد"
         Me.GroupBox7.Visible = False
         '
         'Label20
@@ -879,7 +879,7 @@ Partial Class Form98
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 77
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "إضافة حساب"
         Me.GroupBox9.Visible = False
         '
         'Button1
