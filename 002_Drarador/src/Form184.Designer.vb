@@ -700,7 +700,7 @@ Partial Class Form184
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "رقم البطاقة"
         '
         'ToolStripButton6
         '
@@ -730,7 +730,7 @@ Partial Class Form184
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = ""
+        Me.ToolStripLabel3.Text = "المستخدم"
         '
         'ToolStripLabel4
         '
@@ -740,7 +740,7 @@ Partial Class Form184
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "بطاقة جديدة"
         '
         'ToolStrip1
         '
