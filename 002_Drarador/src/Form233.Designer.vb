@@ -186,7 +186,7 @@ Partial Class Form233
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "وحدة الرصيد"
         Me.Column20.Name = "Column20"
         '
         'Column17
@@ -196,7 +196,7 @@ Partial Class Form233
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "الفرع"
         Me.Column9.Name = "Column9"
         '
         'Column1
@@ -554,7 +554,7 @@ Partial Class Form233
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 33
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إظهار الفرع"
         '
         'ContextMenu1
         '
@@ -579,7 +579,7 @@ Partial Class Form233
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 35
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "حذف الحركات اليتيمة"
         '
         'PictureBox2
         '
