@@ -284,7 +284,7 @@ Partial Class Form144
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 23
-        Me.Label1.Text = ""
+        Me.Label1.Text = "وكيل الخصم"
         '
         'ToolStrip1
         '
@@ -514,7 +514,7 @@ Partial Class Form144
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 40
-        Me.Label83.Text = ""
+        Me.Label83.Text = "تم إرسال تذكير التجديد"
         '
         'CheckBox2
         '
