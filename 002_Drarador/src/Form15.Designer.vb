@@ -365,7 +365,7 @@ Partial Class Form15
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 31
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "تضمين المواد غير المباعة"
         '
         'TextBox3
         '
