@@ -203,12 +203,12 @@ Partial Class Form35
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الرصيد"
         Me.Column14.Name = "Column14"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "وحدة الرصيد"
         Me.Column20.Name = "Column20"
         '
         'Column11
@@ -238,12 +238,12 @@ Partial Class Form35
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "نسبة الربح"
         Me.Column16.Name = "Column16"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الفرع"
         Me.Column23.Name = "Column23"
         '
         'Column2
@@ -367,7 +367,7 @@ Partial Class Form35
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 15
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إظهار السعر الوسطي"
         '
         'CheckBox2
         '
@@ -532,7 +532,7 @@ Partial Class Form35
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 33
-        Me.CheckBox6.Text = ""
+        Me.CheckBox6.Text = "إظهار الفرع"
         '
         'ComboBox3
         '
@@ -556,7 +556,7 @@ Partial Class Form35
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 35
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "حذف الحركات اليتيمة"
         '
         'PictureBox2
         '
