@@ -271,7 +271,7 @@
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "Column10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = "الرقم"
         Me.DataGridViewTextBoxColumn10.Name = "Column10"
         '
         'Column1
