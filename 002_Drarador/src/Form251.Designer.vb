@@ -935,7 +935,7 @@ Partial Class Form251
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة الجدول"
         '
         'ToolStripComboBox4
         '
@@ -1583,12 +1583,12 @@ Partial Class Form251
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "فئة السعر"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = ""
+        Me.ColumnHeader16.Text = "السعر"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
@@ -1665,12 +1665,12 @@ Partial Class Form251
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "المستودع"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "الكمية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
@@ -1972,7 +1972,7 @@ Partial Class Form251
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 81
-        Me.Label67.Text = ""
+        Me.Label67.Text = "نسخ"
         '
         'TextBox32
         '
@@ -2188,27 +2188,27 @@ Partial Class Form251
         '
         'ColumnHeader48
         '
-        Me.ColumnHeader48.Text = ""
+        Me.ColumnHeader48.Text = "رمز المادة"
         Me.ColumnHeader48.Width = 100
         '
         'ColumnHeader49
         '
-        Me.ColumnHeader49.Text = ""
+        Me.ColumnHeader49.Text = "اسم المادة"
         Me.ColumnHeader49.Width = 100
         '
         'ColumnHeader50
         '
-        Me.ColumnHeader50.Text = ""
+        Me.ColumnHeader50.Text = "أدنى سعر بيع"
         Me.ColumnHeader50.Width = 100
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = ""
+        Me.ColumnHeader51.Text = "السعر"
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
         '
-        Me.ColumnHeader31.Text = ""
+        Me.ColumnHeader31.Text = "الفرق"
         Me.ColumnHeader31.Width = 100
         '
         'Label91
@@ -2249,7 +2249,7 @@ Partial Class Form251
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 112
-        Me.Label93.Text = ""
+        Me.Label93.Text = "الزيادة"
         '
         'ListView5
         '
@@ -2322,32 +2322,32 @@ Partial Class Form251
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = ""
+        Me.DataGridViewTextBoxColumn43.HeaderText = "تحديد"
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = ""
+        Me.DataGridViewTextBoxColumn44.HeaderText = "رمز المادة"
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = ""
+        Me.DataGridViewTextBoxColumn45.HeaderText = "اسم المادة"
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = ""
+        Me.DataGridViewTextBoxColumn46.HeaderText = "اللون"
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = ""
+        Me.DataGridViewTextBoxColumn47.HeaderText = "المنشأ"
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'Column53
         '
-        Me.Column53.HeaderText = ""
+        Me.Column53.HeaderText = "ملاحظات المادة"
         Me.Column53.Name = "Column53"
         '
         'Column54
@@ -2501,7 +2501,7 @@ Partial Class Form251
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 129
-        Me.Label32.Text = ""
+        Me.Label32.Text = "الضريبة"
         '
         'ComboBox15
         '
@@ -2547,7 +2547,7 @@ Partial Class Form251
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 135
-        Me.Label16.Text = ""
+        Me.Label16.Text = "نوع المبيعات"
         '
         'Column37
         '
@@ -2677,7 +2677,7 @@ Partial Class Form251
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 145
-        Me.Button14.Text = ""
+        Me.Button14.Text = "تحميل الشعار"
         '
         'PictureBox4
         '
@@ -2722,7 +2722,7 @@ Partial Class Form251
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 151
-        Me.Label106.Text = ""
+        Me.Label106.Text = "الإجمالي مع الضريبة"
         '
         'Label26
         '
@@ -3050,7 +3050,7 @@ Partial Class Form251
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column8
@@ -3220,7 +3220,7 @@ Partial Class Form251
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "ملاحظات المادة"
         Me.Column25.Name = "Column25"
         '
         'Column12
@@ -3245,12 +3245,12 @@ Partial Class Form251
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column3
@@ -3260,17 +3260,17 @@ Partial Class Form251
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الكمية المجانية"
         Me.Column14.Name = "Column14"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "عدد العبوات"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "وحدة التعبئة"
         Me.Column6.Name = "Column6"
         '
         'Column9
@@ -3285,7 +3285,7 @@ Partial Class Form251
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "وحدة التعبئة"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -3295,27 +3295,27 @@ Partial Class Form251
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "العدد"
         Me.Column57.Name = "Column57"
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "قيمة الضريبة"
         Me.Column43.Name = "Column43"
         '
         'Column49
         '
-        Me.Column49.HeaderText = ""
+        Me.Column49.HeaderText = "الإجمالي بعد الضريبة"
         Me.Column49.Name = "Column49"
         '
         'Column61
         '
-        Me.Column61.HeaderText = ""
+        Me.Column61.HeaderText = "السماكة"
         Me.Column61.Name = "Column61"
         '
         'TextBox3
@@ -3407,17 +3407,17 @@ Partial Class Form251
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = ""
+        Me.ColumnHeader10.Text = "رمز المادة"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.Text = "اسم المادة"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = ""
+        Me.ColumnHeader12.Text = "الرصيد"
         Me.ColumnHeader12.Width = 100
         '
         'Button8
@@ -3446,7 +3446,7 @@ Partial Class Form251
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "رمز المادة"
         Me.ColumnHeader14.Width = 100
         '
         'TextBox51
@@ -3818,7 +3818,7 @@ Partial Class Form251
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -3826,7 +3826,7 @@ Partial Class Form251
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -3834,7 +3834,7 @@ Partial Class Form251
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'Panel6
         '
