@@ -693,7 +693,7 @@ Partial Class form253
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -763,7 +763,7 @@ Partial Class form253
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column8
@@ -798,7 +798,7 @@ Partial Class form253
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الكمية المجانية"
         Me.Column14.Name = "Column14"
         '
         'Column44
@@ -808,12 +808,12 @@ Partial Class form253
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "قيمة الضريبة"
         Me.Column43.Name = "Column43"
         '
         'Column49
         '
-        Me.Column49.HeaderText = ""
+        Me.Column49.HeaderText = "الإجمالي بعد الضريبة"
         Me.Column49.Name = "Column49"
         '
         'Column15
@@ -823,17 +823,17 @@ Partial Class form253
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "وحدة التعبئة"
         Me.Column6.Name = "Column6"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "عدد العبوات"
         Me.Column5.Name = "Column5"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "وحدة التعبئة"
         Me.Column20.Name = "Column20"
         '
         'Column12
@@ -858,22 +858,22 @@ Partial Class form253
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column61
         '
-        Me.Column61.HeaderText = ""
+        Me.Column61.HeaderText = "السماكة"
         Me.Column61.Name = "Column61"
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "العدد"
         Me.Column57.Name = "Column57"
         '
         'Column24
@@ -888,7 +888,7 @@ Partial Class form253
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "ملاحظات المادة"
         Me.Column25.Name = "Column25"
         '
         'ComboBox1
@@ -1475,12 +1475,12 @@ Partial Class form253
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "فئة السعر"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "السعر"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
@@ -1534,12 +1534,12 @@ Partial Class form253
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "المستودع"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "الكمية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
@@ -1841,7 +1841,7 @@ Partial Class form253
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 94
-        Me.Label67.Text = ""
+        Me.Label67.Text = "نسخ"
         '
         'TextBox32
         '
@@ -2041,27 +2041,27 @@ Partial Class form253
         '
         'ColumnHeader48
         '
-        Me.ColumnHeader48.Text = ""
+        Me.ColumnHeader48.Text = "رمز المادة"
         Me.ColumnHeader48.Width = 100
         '
         'ColumnHeader49
         '
-        Me.ColumnHeader49.Text = ""
+        Me.ColumnHeader49.Text = "اسم المادة"
         Me.ColumnHeader49.Width = 100
         '
         'ColumnHeader50
         '
-        Me.ColumnHeader50.Text = ""
+        Me.ColumnHeader50.Text = "أدنى سعر بيع"
         Me.ColumnHeader50.Width = 100
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = ""
+        Me.ColumnHeader51.Text = "السعر"
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
         '
-        Me.ColumnHeader31.Text = ""
+        Me.ColumnHeader31.Text = "الفرق"
         Me.ColumnHeader31.Width = 100
         '
         'Label91
@@ -2102,7 +2102,7 @@ Partial Class form253
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 123
-        Me.Label93.Text = ""
+        Me.Label93.Text = "الزيادة"
         '
         'ListView5
         '
@@ -2212,32 +2212,32 @@ Partial Class form253
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = ""
+        Me.DataGridViewTextBoxColumn43.HeaderText = "تحديد"
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = ""
+        Me.DataGridViewTextBoxColumn44.HeaderText = "رمز المادة"
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = ""
+        Me.DataGridViewTextBoxColumn45.HeaderText = "اسم المادة"
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = ""
+        Me.DataGridViewTextBoxColumn46.HeaderText = "اللون"
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = ""
+        Me.DataGridViewTextBoxColumn47.HeaderText = "المنشأ"
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'Column53
         '
-        Me.Column53.HeaderText = ""
+        Me.Column53.HeaderText = "ملاحظات المادة"
         Me.Column53.Name = "Column53"
         '
         'Column54
@@ -2448,7 +2448,7 @@ Partial Class form253
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 141
-        Me.Label32.Text = ""
+        Me.Label32.Text = "الضريبة"
         '
         'ComboBox15
         '
@@ -2494,7 +2494,7 @@ Partial Class form253
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 147
-        Me.Label16.Text = ""
+        Me.Label16.Text = "نوع المبيعات"
         '
         'TextBox30
         '
@@ -2574,7 +2574,7 @@ Partial Class form253
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 157
-        Me.Button14.Text = ""
+        Me.Button14.Text = "تحميل الشعار"
         '
         'PictureBox4
         '
@@ -2619,7 +2619,7 @@ Partial Class form253
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 163
-        Me.Label106.Text = ""
+        Me.Label106.Text = "الإجمالي مع الضريبة"
         '
         'Label26
         '
@@ -2988,7 +2988,7 @@ Partial Class form253
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة الجدول"
         '
         'ToolStripMenuItem33
         '
@@ -3613,7 +3613,7 @@ Partial Class form253
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -3621,7 +3621,7 @@ Partial Class form253
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -3629,7 +3629,7 @@ Partial Class form253
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'Panel6
         '
