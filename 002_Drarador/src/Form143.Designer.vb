@@ -595,7 +595,7 @@ Partial Class Form143
         Me.Label198.Name = "Label198"
         Me.Label198.Size = New System.Drawing.Size(120, 20)
         Me.Label198.TabIndex = 25
-        Me.Label198.Text = ""
+        Me.Label198.Text = "متوسط التكلفة"
         '
         'Label195
         '
@@ -603,7 +603,7 @@ Partial Class Form143
         Me.Label195.Name = "Label195"
         Me.Label195.Size = New System.Drawing.Size(120, 20)
         Me.Label195.TabIndex = 26
-        Me.Label195.Text = ""
+        Me.Label195.Text = "الرصيد"
         '
         'Label196
         '
@@ -635,7 +635,7 @@ Partial Class Form143
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 30
-        Me.Label43.Text = ""
+        Me.Label43.Text = "الوحدة"
         '
         'ComboBox11
         '
@@ -839,7 +839,7 @@ Partial Class Form143
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -927,7 +927,7 @@ Partial Class Form143
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 53
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'ComboBox3
         '
@@ -949,7 +949,7 @@ Partial Class Form143
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 56
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'RadioButton1
         '
@@ -987,42 +987,42 @@ Partial Class Form143
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "اسم المادة"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "الوحدة الأولى"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "رمز المادة"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "الوحدة الثانية"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "رمز الوحدة الثانية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = ""
+        Me.ColumnHeader7.Text = "الوحدة الثالثة"
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = ""
+        Me.ColumnHeader8.Text = "رمز الوحدة الثالثة"
         Me.ColumnHeader8.Width = 100
         '
         'CheckBox1
@@ -1047,7 +1047,7 @@ Partial Class Form143
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 63
-        Me.CheckBox5.Text = ""
+        Me.CheckBox5.Text = "يبدأ بـ"
         '
         'Label10
         '
@@ -1071,7 +1071,7 @@ Partial Class Form143
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 66
-        Me.Label24.Text = ""
+        Me.Label24.Text = "المجموعة"
         '
         'TextBox10
         '
@@ -1322,7 +1322,7 @@ Partial Class Form143
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 82
-        Me.Label16.Text = ""
+        Me.Label16.Text = "نسبة الضريبة"
         '
         'Label17
         '
@@ -1416,12 +1416,12 @@ Partial Class Form143
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column3
@@ -1431,7 +1431,7 @@ Partial Class Form143
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الكمية المجانية"
         Me.Column14.Name = "Column14"
         '
         'Column4
@@ -1441,7 +1441,7 @@ Partial Class Form143
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column7
@@ -1551,17 +1551,17 @@ Partial Class Form143
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية الفرعية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة الفرعية"
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "الوحدة الفرعية"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -1575,7 +1575,7 @@ Partial Class Form143
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 86
-        Me.Label18.Text = ""
+        Me.Label18.Text = "البيان"
         '
         'TextBox3
         '
@@ -1628,7 +1628,7 @@ Partial Class Form143
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 93
-        Me.Label32.Text = ""
+        Me.Label32.Text = "الضريبة"
         '
         'Label33
         '
@@ -1685,22 +1685,22 @@ Partial Class Form143
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = ""
+        Me.ColumnHeader9.Text = "رمز المادة"
         Me.ColumnHeader9.Width = 100
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = ""
+        Me.ColumnHeader10.Text = "اسم المادة"
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = ""
+        Me.ColumnHeader11.Text = "الرصيد الحالي"
         Me.ColumnHeader11.Width = 100
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = ""
+        Me.ColumnHeader12.Text = "الكمية"
         Me.ColumnHeader12.Width = 100
         '
         'Button8
@@ -1724,47 +1724,47 @@ Partial Class Form143
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Text = ""
+        Me.ColumnHeader13.Text = "رمز المادة"
         Me.ColumnHeader13.Width = 100
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "اسم المادة"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "الرصيد الحالي"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Text = ""
+        Me.ColumnHeader16.Text = "الكمية"
         Me.ColumnHeader16.Width = 100
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Text = ""
+        Me.ColumnHeader17.Text = "الرصيد بعد البيع"
         Me.ColumnHeader17.Width = 100
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = ""
+        Me.ColumnHeader18.Text = "الحد الأدنى"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = ""
+        Me.ColumnHeader19.Text = "الحد الأعلى"
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Text = ""
+        Me.ColumnHeader20.Text = "الفرق"
         Me.ColumnHeader20.Width = 100
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Text = ""
+        Me.ColumnHeader21.Text = "الوحدة"
         Me.ColumnHeader21.Width = 100
         '
         'ColumnHeader22
@@ -1798,7 +1798,7 @@ Partial Class Form143
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 103
-        Me.Label36.Text = ""
+        Me.Label36.Text = "مركز الكلفة"
         '
         'Label38
         '
@@ -2042,7 +2042,7 @@ Partial Class Form143
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 120
-        Me.Label20.Text = ""
+        Me.Label20.Text = "الخصم"
         '
         'Label19
         '

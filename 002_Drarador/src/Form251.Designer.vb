@@ -1956,7 +1956,7 @@ Partial Class Form251
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 79
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'Label78
         '
@@ -3265,12 +3265,12 @@ Partial Class Form251
         '
         'Column5
         '
-        Me.Column5.HeaderText = "عدد العبوات"
+        Me.Column5.HeaderText = "الكمية الفرعية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "وحدة التعبئة"
+        Me.Column6.HeaderText = "الوحدة الفرعية"
         Me.Column6.Name = "Column6"
         '
         'Column9
@@ -3285,7 +3285,7 @@ Partial Class Form251
         '
         'Column20
         '
-        Me.Column20.HeaderText = "وحدة التعبئة"
+        Me.Column20.HeaderText = "الوحدة الفرعية"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -3800,7 +3800,7 @@ Partial Class Form251
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 246
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'Panel5
         '

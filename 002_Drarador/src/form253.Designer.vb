@@ -823,17 +823,17 @@ Partial Class form253
         '
         'Column6
         '
-        Me.Column6.HeaderText = "وحدة التعبئة"
+        Me.Column6.HeaderText = "الوحدة الفرعية"
         Me.Column6.Name = "Column6"
         '
         'Column5
         '
-        Me.Column5.HeaderText = "عدد العبوات"
+        Me.Column5.HeaderText = "الكمية الفرعية"
         Me.Column5.Name = "Column5"
         '
         'Column20
         '
-        Me.Column20.HeaderText = "وحدة التعبئة"
+        Me.Column20.HeaderText = "الوحدة الفرعية"
         Me.Column20.Name = "Column20"
         '
         'Column12
@@ -1825,7 +1825,7 @@ Partial Class form253
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 92
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'Label78
         '
@@ -3577,7 +3577,7 @@ Partial Class form253
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 241
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'ListView7
         '
