@@ -576,7 +576,7 @@ Partial Class Form74
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 1
-        Me.Button1.Text = ""
+        Me.Button1.Text = "إضافة المحدد"
         '
         'Button51
         '
@@ -694,7 +694,7 @@ Partial Class Form74
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 15
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "عرض التاريخ"
         '
         'ListBox7
         '
@@ -723,7 +723,7 @@ Partial Class Form74
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 19
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -731,7 +731,7 @@ Partial Class Form74
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 20
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -739,7 +739,7 @@ Partial Class Form74
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 21
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'GroupBox22
         '
@@ -756,7 +756,7 @@ Partial Class Form74
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 0
-        Me.Button11.Text = ""
+        Me.Button11.Text = "إغلاق"
         '
         'CheckBox4
         '
@@ -1359,7 +1359,7 @@ Partial Class Form74
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(272, 155)
         Me.GroupBox2.TabIndex = 66
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "بحث عن حساب"
         Me.GroupBox2.Visible = False
         '
         'Button9
@@ -1586,17 +1586,17 @@ Partial Class Form74
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "معامل الوحدة الثانية"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "الوحدة الثالثة"
         Me.Column13.Name = "Column13"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "معامل الوحدة الثالثة"
         Me.Column14.Name = "Column14"
         '
         'GroupBox3
@@ -1608,7 +1608,7 @@ Partial Class Form74
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(272, 80)
         Me.GroupBox3.TabIndex = 83
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن مادة"
         Me.GroupBox3.Visible = False
         '
         'Button2
@@ -1617,7 +1617,7 @@ Partial Class Form74
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = ""
+        Me.Button2.Text = "إلغاء"
         '
         'ComboBox5
         '
@@ -1661,37 +1661,37 @@ Partial Class Form74
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "رمز المادة"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "اسم المادة"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "الوحدة الأولى"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "الوحدة الثانية"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "رمز الوحدة الثانية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = ""
+        Me.ColumnHeader7.Text = "الوحدة الثالثة"
         Me.ColumnHeader7.Width = 100
         '
         'CheckBox1
@@ -1831,7 +1831,7 @@ Partial Class Form74
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "الوحدة"
         Me.Column43.Name = "Column43"
         '
         'Column44
