@@ -743,7 +743,7 @@ Partial Public Class Form138
         Me.Groupbox3.Name = "Groupbox3"
         Me.Groupbox3.Size = New System.Drawing.Size(238, 62)
         Me.Groupbox3.TabIndex = 61
-        Me.Groupbox3.Text = ""
+        Me.Groupbox3.Text = "تنبيه"
         Me.Groupbox3.Visible = False
         '
         'Label60
@@ -792,17 +792,17 @@ Partial Public Class Form138
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "الاسم"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "رقم الجوال"
         Me.ColumnHeader3.Width = 100
         '
         'TabControl2
@@ -933,7 +933,7 @@ Partial Public Class Form138
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 67
-        Me.Label12.Text = ""
+        Me.Label12.Text = "الاسم"
         '
         'TextBox15
         '
@@ -963,7 +963,7 @@ Partial Public Class Form138
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 71
-        Me.Label13.Text = ""
+        Me.Label13.Text = "اسم العائلة"
         '
         'TextBox21
         '
@@ -1009,7 +1009,7 @@ Partial Public Class Form138
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 77
-        Me.Label9.Text = ""
+        Me.Label9.Text = "الاسم الكامل"
         '
         'ComboBox1
         '
@@ -1024,7 +1024,7 @@ Partial Public Class Form138
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 79
-        Me.Label31.Text = ""
+        Me.Label31.Text = "التصنيف"
         '
         'TextBox1
         '
@@ -1144,7 +1144,7 @@ Partial Public Class Form138
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 83
-        Me.Label3.Text = ""
+        Me.Label3.Text = "الشركة"
         '
         'TextBox16
         '
@@ -1362,12 +1362,12 @@ Partial Public Class Form138
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Text = ""
+        Me.ColumnHeader14.Text = "الاسم"
         Me.ColumnHeader14.Width = 100
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Text = ""
+        Me.ColumnHeader15.Text = "رقم الجوال"
         Me.ColumnHeader15.Width = 100
         '
         'ColumnHeader4
