@@ -234,7 +234,7 @@
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم المستند"
         '
         'ToolStripTextBox1
         '
@@ -264,7 +264,7 @@
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel3
         '
@@ -545,7 +545,7 @@
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(272, 155)
         Me.GroupBox2.TabIndex = 31
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "بحث عن حساب"
         '
         'Button9
         '
@@ -778,7 +778,7 @@
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(222, 81)
         Me.GroupBox3.TabIndex = 48
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن مادة"
         Me.GroupBox3.Visible = False
         '
         'Button2
@@ -787,7 +787,7 @@
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 0
-        Me.Button2.Text = ""
+        Me.Button2.Text = "إلغاء"
         '
         'Button1
         '
@@ -795,7 +795,7 @@
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 1
-        Me.Button1.Text = ""
+        Me.Button1.Text = "إضافة المحدد"
         '
         'ComboBox5
         '
@@ -832,42 +832,42 @@
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "م"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "اسم المادة"
         Me.ColumnHeader2.Width = 100
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = ""
+        Me.ColumnHeader3.Text = "الوحدة الأولى"
         Me.ColumnHeader3.Width = 100
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = ""
+        Me.ColumnHeader4.Text = "رمز المادة"
         Me.ColumnHeader4.Width = 100
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = ""
+        Me.ColumnHeader5.Text = "الوحدة الثانية"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = ""
+        Me.ColumnHeader6.Text = "رمز الوحدة الثانية"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = ""
+        Me.ColumnHeader7.Text = "الوحدة الثالثة"
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = ""
+        Me.ColumnHeader8.Text = "رمز الوحدة الثالثة"
         Me.ColumnHeader8.Width = 100
         '
         'CheckBox1
@@ -884,7 +884,7 @@
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 53
-        Me.CheckBox5.Text = ""
+        Me.CheckBox5.Text = "يبدأ بـ"
         '
         'Label85
         '
