@@ -149,7 +149,7 @@
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 0
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "مع المرتجعات"
         '
         'ComboBox1
         '
@@ -411,7 +411,7 @@
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "رقم الفاتورة"
         Me.Column3.Name = "Column3"
         '
         'Column4
@@ -476,7 +476,7 @@
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "إجمالي الفاتورة"
         Me.Column22.Name = "Column22"
         '
         'Column15
@@ -511,7 +511,7 @@
         '
         'Column24
         '
-        Me.Column24.HeaderText = ""
+        Me.Column24.HeaderText = "الترحيل"
         Me.Column24.Name = "Column24"
         '
         'RadioButton4
@@ -976,7 +976,7 @@
         Me.CheckBox13.Name = "CheckBox13"
         Me.CheckBox13.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox13.TabIndex = 70
-        Me.CheckBox13.Text = ""
+        Me.CheckBox13.Text = "فحص الترحيل"
         '
         'Label39
         '
