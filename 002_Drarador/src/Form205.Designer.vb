@@ -525,7 +525,7 @@ Partial Class Form205
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 38
-        Me.CheckBox5.Text = ""
+        Me.CheckBox5.Text = "إظهار البيان"
         '
         'CheckBox4
         '
@@ -871,12 +871,12 @@ Partial Class Form205
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "رمز المادة"
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "اسم المادة"
         Me.Column3.Name = "Column3"
         '
         'Column4
@@ -886,12 +886,12 @@ Partial Class Form205
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "رقم الفاتورة"
         Me.Column5.Name = "Column5"
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "الكمية"
         Me.Column7.Name = "Column7"
         '
         'Column8
@@ -901,7 +901,7 @@ Partial Class Form205
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "السعر"
         Me.Column10.Name = "Column10"
         '
         'Column11
@@ -911,17 +911,17 @@ Partial Class Form205
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "صافي السعر"
         Me.Column12.Name = "Column12"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الإجمالي"
         Me.Column14.Name = "Column14"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "كلفة الوحدة"
         Me.Column9.Name = "Column9"
         '
         'Column20
@@ -931,17 +931,17 @@ Partial Class Form205
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "ربح الوحدة"
         Me.Column13.Name = "Column13"
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "الربح"
         Me.Column15.Name = "Column15"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "نسبة الربح"
         Me.Column17.Name = "Column17"
         '
         'Column16
@@ -985,7 +985,7 @@ Partial Class Form205
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "طباعة"
         '
         'ToolStripButton3
         '
@@ -1178,7 +1178,7 @@ Partial Class Form205
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox8.TabIndex = 87
-        Me.CheckBox8.Text = ""
+        Me.CheckBox8.Text = "حسب الوقت"
         '
         'ComboBox5
         '
@@ -1211,7 +1211,7 @@ Partial Class Form205
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = ""
+        Me.RadioButton1.Text = "المبيعات النقدية"
         '
         'RadioButton2
         '
@@ -1219,7 +1219,7 @@ Partial Class Form205
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = ""
+        Me.RadioButton2.Text = "المبيعات الآجلة"
         '
         'RadioButton3
         '
@@ -1228,7 +1228,7 @@ Partial Class Form205
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = ""
+        Me.RadioButton3.Text = "كل المبيعات"
         '
         'Process1
         '
