@@ -40,6 +40,8 @@ Public Class LayoutTests
                         report.ToolStripButton1.PerformClick()
                         report.ComboBox3.SelectedItem = tech
                         report.TextBox1.Text = "B22 caller"
+                        ' An open report, so that the closed reports other tests list do not take it.
+                        report.ComboBox1.SelectedItem = "تقرير مفتوح عميل"
                         boxes.Texts.Clear()
                         report.ToolStripButton2.PerformClick()
                         Application.DoEvents()
