@@ -500,6 +500,7 @@ Partial Public Class Form217
                     ProgressBar1.Value = ppr
                     delet_record89(al, "bnumber", now_number_bill, "mat11", "i26")
                 Next
+                delet_record89("daily", "daily8", now_number_bill, "daily7", "i26")
                 ' The invoice rows in drarador39 are deleted last. If an earlier delete fails, they
                 ' remain, and the lookup above can still find the invoice.
                 delet_record89("drarador39", "taa01", Modify_num(now_number_bill), "taa36", "i26")
