@@ -54,7 +54,10 @@ Public Class ReportTests
                 Edit(invoice, "Column1", "P1")
                 Edit(invoice, "Column3", "2")
                 Tool(invoice, "ToolStripButton2").PerformClick()
-                Tool(invoice, "ToolStripTextBox1").Text = "1"
+                ' The number the line was saved under: other tests' invoices in the shared company may come first.
+                Dim saved As New DataTable
+                Call New SqlClient.SqlDataAdapter("select bnumber from bill2 where material = 'Pen  -P1' order by serial desc", CSUD).Fill(saved)
+                Tool(invoice, "ToolStripTextBox1").Text = CStr(Val(saved.Rows(0)(0)))
                 Dim preview = Open("Form76", Sub() Tool(invoice, "ToolStripButton14").PerformClick())
                 Try
                     Assert.True(preview IsNot Nothing, "no preview: " & String.Join(" // ", boxes.Texts))
