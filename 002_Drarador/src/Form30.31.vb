@@ -193,20 +193,21 @@ Partial Public Class Form30
      t761, t762, t763, t764, t765, t766, t767, t768, t769, t770, t771, t772, t773, t774, t775, t776, t777, t778, t779, t780,
      t781, t782, t783, t784, t785, t786, t787, t788, t789, t790, t791, t792, t793, t794, t795, t796, t797, t798, t799, t800}
             Dim names As New List(Of String)
+            Dim cols As New List(Of String)
             ' Names and parameters are built in the same pass, so placeholder k+1 always pairs
             ' with values(k); values(0) becomes @t1.
             For k As Integer = 0 To values.Length - 1
                 names.Add("@t" & (k + 1))
+                cols.Add("taa" & (k + 1).ToString("00"))
                 ' A Nothing argument is sent as an empty string, never as NULL, so that column
                 ' receives '' converted to its type. AddWithValue types each parameter from the
                 ' .NET String.
                 oCmd1.Parameters.AddWithValue("@t" & (k + 1), If(values(k), ""))
             Next
-            ' With no column list, the values go onto the table's columns by position, so the
-            ' target's insertable columns must match these 800 values in count and declared order,
-            ' or the insert fails. table_name is placed into the text as written, so a name that
-            ' needs brackets must be passed in bracketed.
-            oCmd1.CommandText = "insert into " & table_name & " values ( " & String.Join(",", names) & ")"
+            ' The values go onto taa01 to taa800 by name: the upgrade step tahdith150 adds taa801 to
+            ' taa1000, which these inserts leave empty. table_name is placed into the text as written,
+            ' so a name that needs brackets must be passed in bracketed.
+            oCmd1.CommandText = "insert into " & table_name & " (" & String.Join(",", cols) & ") values ( " & String.Join(",", names) & ")"
 
 
             oCmd1.ExecuteNonQuery()

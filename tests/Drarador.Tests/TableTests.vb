@@ -22,11 +22,11 @@ Public Class TableTests
                                  "spromat/10", "tot_sho/4", "bshow1/12", "bshow2", "bshow3/12", "bshow4/12", "rep1", "hamzaph",
                                  "hamzaphp", "hamzaph1", "hamzaphp1", "lib_add", "lib_ph", "drarador_ph", "cc1/210", "cc2/5",
                                  "pc1", "phta", "qq1/210", "qq2/12", "pq1", "drarador003/50", "drarador004/100", "drarador005/35",
-                                 "drarador006/60", "drarador007/50", "drarador009/50", "drarador011/5", "drarador014/800",
+                                 "drarador006/60", "drarador007/50", "drarador009/50", "drarador011/5", "drarador014/1000",
                                  "drarador015/50", "drarador016/50", "drarador018/50", "drarador019", "drarador021/50",
                                  "drarador022/50", "drarador023/50", "drarador025", "drarador026/15", "drarador027/100",
                                  "drarador028/7", "drarador029/15", "drarador30/50", "drarador34/50", "drarador35", "drarador37/100",
-                                 "drarador43", "drarador45/50", "drarador51", "libraa03/50", "libraa08/30", "libraa12/4",
+                                 "drarador43", "drarador45/50", "drarador51", "libraa03/50", "libraa08/30", "libraa12/10",
                                  "libraa19/10", "libraa18", "libraa20", "libraa22/20", "libraa31/60", "libraw01/150", "libraw03/150"}
             Dim p = t.Split("/"c)
             Dim ds As New DataSet
