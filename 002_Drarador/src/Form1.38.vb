@@ -799,10 +799,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' Creates the company database named in GroupPanel1 (ButtonX2): the database on server_name, its
     ''' guides, invoice, voucher and settings tables and every other table its screens read and write
-    ''' (each by the routine whose columns its writers fill: the one the upgrade steps tahdith67 to
-    ''' tahdith166 use for it where they create it), the first user (TextBox14, TextBox13) with every
-    ''' right and its settings rows in basics, basics1 and basics2 as Form212 writes a new user's (the
-    ''' fiscal year start of DateTimePicker2 and the company name of TextBox8 in basics), and its row
+    ''' that the upgrade steps do not make (each by the routine whose columns its writers fill), the
+    ''' first user (TextBox14, TextBox13) with every right and its settings rows in basics and basics1
+    ''' (the fiscal year start of DateTimePicker2 and the company name of TextBox8 in basics), then the
+    ''' upgrade steps tahdith67 to tahdith206 in their numbered order (their tables, the user's basics2
+    ''' row, columns and settings defaults), and its row
     ''' in dsorce's data_base under the account code of TextBox20, then lists it.
     ''' </summary>
     Private Sub Process4_Exited(sender As Object, e As EventArgs) Handles Process4.Exited
