@@ -3121,7 +3121,7 @@ Partial Class Form103
         '
         'Column29
         '
-        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
+        Me.Column29.HeaderText = "نسبة الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column55
@@ -3211,7 +3211,7 @@ Partial Class Form103
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = "سعر الوحدة العددية"
         Me.Column24.Name = "Column24"
         '
         'Column26

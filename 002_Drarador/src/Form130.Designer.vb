@@ -1046,7 +1046,7 @@ Partial Class Form130
         '
         'Column18
         '
-        Me.Column18.HeaderText = "الفرع"
+        Me.Column18.HeaderText = "الخامة"
         Me.Column18.Name = "Column18"
         '
         'Column19

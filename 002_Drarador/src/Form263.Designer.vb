@@ -827,7 +827,7 @@ Partial Class Form263
         '
         'Column29
         '
-        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
+        Me.Column29.HeaderText = "نسبة الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column43
@@ -887,7 +887,7 @@ Partial Class Form263
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = "سعر الوحدة العددية"
         Me.Column24.Name = "Column24"
         '
         'Column26
