@@ -248,7 +248,7 @@ Partial Class Form10
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 7
-        Me.Button2.Text = "تطبيق نسبة الإقرار الثاني على كل المواد"
+        Me.Button2.Text = "تطبيق الإقرار 2"
         '
         'TextBox9
         '
@@ -285,7 +285,7 @@ Partial Class Form10
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 12
-        Me.Button3.Text = "تطبيق نسبة الإقرار الثالث على كل المواد"
+        Me.Button3.Text = "تطبيق الإقرار 3"
         '
         'TextBox10
         '
@@ -322,7 +322,7 @@ Partial Class Form10
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 17
-        Me.Button4.Text = "تطبيق نسبة الإقرار الرابع على كل المواد"
+        Me.Button4.Text = "تطبيق الإقرار 4"
         '
         'TextBox11
         '
@@ -849,7 +849,7 @@ Partial Class Form10
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 80
-        Me.Button1.Text = "تطبيق نسبة الإقرار الأول على كل المواد"
+        Me.Button1.Text = "تطبيق الإقرار 1"
         '
         'Label5
         '
