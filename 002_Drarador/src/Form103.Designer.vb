@@ -3534,6 +3534,7 @@ Partial Class Form103
         '
         Me.ComboBox1.Location = New System.Drawing.Point(594, 2436)
         Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 207
         '

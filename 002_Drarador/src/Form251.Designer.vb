@@ -3495,6 +3495,7 @@ Partial Class Form251
         '
         Me.ComboBox1.Location = New System.Drawing.Point(824, 2437)
         Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 208
         '

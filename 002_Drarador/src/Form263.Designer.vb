@@ -1122,6 +1122,7 @@ Partial Class Form263
         '
         Me.ComboBox1.Location = New System.Drawing.Point(764, 316)
         Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 15
         '

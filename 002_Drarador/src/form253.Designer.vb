@@ -895,6 +895,7 @@ Partial Class form253
         '
         Me.ComboBox1.Location = New System.Drawing.Point(774, 141)
         Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 11
         '
