@@ -1416,7 +1416,7 @@ Partial Class Form115
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 78
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '
@@ -1576,7 +1576,7 @@ Partial Class Form115
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 99
-        Me.Label120.Text = "جوال الزبون"
+        Me.Label120.Text = ""
         '
         'Label12
         '
@@ -1608,7 +1608,7 @@ Partial Class Form115
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 103
-        Me.Label14.Text = "رقم الجوال"
+        Me.Label14.Text = ""
         '
         'Label17
         '

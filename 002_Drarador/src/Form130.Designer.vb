@@ -325,7 +325,7 @@ Partial Class Form130
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 4
-        Me.Label7.Text = "اسم الزبون"
+        Me.Label7.Text = ""
         '
         'ComboBox1
         '
@@ -387,7 +387,7 @@ Partial Class Form130
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 12
-        Me.Label13.Text = "فئة السعر"
+        Me.Label13.Text = ""
         '
         'Label80
         '
@@ -1191,7 +1191,7 @@ Partial Class Form130
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 58
-        Me.Label28.Text = "رقم المستند"
+        Me.Label28.Text = ""
         '
         'Label1
         '
@@ -1267,7 +1267,7 @@ Partial Class Form130
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 68
-        Me.Label21.Text = "تاريخ الاستحقاق"
+        Me.Label21.Text = ""
         '
         'ComboBox20
         '
@@ -1523,7 +1523,7 @@ Partial Class Form130
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 96
-        Me.Label14.Text = "رقم الجوال"
+        Me.Label14.Text = ""
         '
         'ComboBox2
         '

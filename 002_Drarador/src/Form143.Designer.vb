@@ -1304,7 +1304,7 @@ Partial Class Form143
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 80
-        Me.Label14.Text = "رقم الجوال"
+        Me.Label14.Text = ""
         '
         'Label15
         '
@@ -1328,7 +1328,7 @@ Partial Class Form143
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 83
-        Me.Label17.Text = "اسم الحساب"
+        Me.Label17.Text = ""
         '
         'Panel1
         '
@@ -1986,7 +1986,7 @@ Partial Class Form143
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 113
-        Me.Label28.Text = "رقم المستند"
+        Me.Label28.Text = ""
         '
         'TextBox7
         '
@@ -2110,7 +2110,7 @@ Partial Class Form143
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 129
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '
@@ -2270,7 +2270,7 @@ Partial Class Form143
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 150
-        Me.Label120.Text = "جوال الزبون"
+        Me.Label120.Text = ""
         '
         'OpenFileDialog1
         '

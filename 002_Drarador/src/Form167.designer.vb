@@ -501,7 +501,7 @@ Partial Class Form167
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 10
-        Me.Label52.Text = "طريقة التسليم"
+        Me.Label52.Text = ""
         '
         'TextBox10
         '
@@ -1637,7 +1637,7 @@ Partial Class Form167
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 54
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '
@@ -1938,7 +1938,7 @@ Partial Class Form167
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 86
-        Me.Label94.Text = "المندوب"
+        Me.Label94.Text = ""
         '
         'Label106
         '
@@ -2337,7 +2337,7 @@ Partial Class Form167
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 123
-        Me.Label120.Text = "جوال الزبون"
+        Me.Label120.Text = ""
         '
         'Panel5
         '

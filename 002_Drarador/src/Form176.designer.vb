@@ -525,7 +525,7 @@ Partial Class Form176
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 14
-        Me.Label52.Text = "طريقة التسليم"
+        Me.Label52.Text = ""
         '
         'DataGridView2
         '
@@ -2096,7 +2096,7 @@ Partial Class Form176
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 107
-        Me.Label7.Text = "اسم الزبون"
+        Me.Label7.Text = ""
         '
         'Label6
         '
@@ -2142,7 +2142,7 @@ Partial Class Form176
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 113
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '

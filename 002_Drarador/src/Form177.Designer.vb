@@ -920,7 +920,7 @@ Partial Class Form177
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 28
-        Me.Label21.Text = "تاريخ الاستحقاق"
+        Me.Label21.Text = ""
         '
         'Label47
         '
@@ -1238,7 +1238,7 @@ Partial Class Form177
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 54
-        Me.Label7.Text = "اسم الزبون"
+        Me.Label7.Text = ""
         '
         'ComboBox10
         '
@@ -1253,7 +1253,7 @@ Partial Class Form177
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 56
-        Me.Label37.Text = "نوع الفاتورة"
+        Me.Label37.Text = ""
         '
         'DataGridViewTextBoxColumn27
         '
@@ -1279,7 +1279,7 @@ Partial Class Form177
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 58
-        Me.Label13.Text = "فئة السعر"
+        Me.Label13.Text = ""
         '
         'ListBox7
         '

@@ -1197,7 +1197,7 @@ Partial Class Form217
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 53
-        Me.Label37.Text = "نوع الفاتورة"
+        Me.Label37.Text = ""
         '
         'Label3
         '
@@ -1213,7 +1213,7 @@ Partial Class Form217
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 55
-        Me.Label7.Text = "اسم الزبون"
+        Me.Label7.Text = ""
         '
         'PictureBox1
         '

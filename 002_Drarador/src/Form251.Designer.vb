@@ -2131,7 +2131,7 @@ Partial Class Form251
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 102
-        Me.Label90.Text = "حساب الباقي النقدي"
+        Me.Label90.Text = ""
         '
         'DateTimePicker1
         '
@@ -3622,7 +3622,7 @@ Partial Class Form251
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 224
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '

@@ -1249,7 +1249,7 @@ Partial Class Form263
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 31
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '
@@ -1409,7 +1409,7 @@ Partial Class Form263
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 52
-        Me.Label120.Text = "جوال الزبون"
+        Me.Label120.Text = ""
         '
         'ComboBox10
         '
@@ -3332,7 +3332,7 @@ Partial Class Form263
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 197
-        Me.Label14.Text = "رقم الجوال"
+        Me.Label14.Text = ""
         '
         'TextBox43
         '

@@ -426,7 +426,7 @@
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 34
-        Me.Label13.Text = "فئة السعر"
+        Me.Label13.Text = ""
         '
         'DataGridView1
         '

@@ -421,7 +421,7 @@ Partial Class Form74
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 7
-        Me.Label28.Text = "رقم المستند"
+        Me.Label28.Text = ""
         '
         'PictureBox1
         '
@@ -1213,7 +1213,7 @@ Partial Class Form74
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 50
-        Me.Label21.Text = "تاريخ الاستحقاق"
+        Me.Label21.Text = ""
         '
         'Label19
         '

@@ -284,7 +284,7 @@ Partial Class Form77
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 2
-        Me.Label37.Text = "نوع الفاتورة"
+        Me.Label37.Text = ""
         '
         'Button9
         '
@@ -948,7 +948,7 @@ Partial Class Form77
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 45
-        Me.Label14.Text = "رقم الجوال"
+        Me.Label14.Text = ""
         '
         'Label15
         '

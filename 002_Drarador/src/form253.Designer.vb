@@ -1022,7 +1022,7 @@ Partial Class form253
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 27
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '
@@ -2891,7 +2891,7 @@ Partial Class form253
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 198
-        Me.Label120.Text = "جوال الزبون"
+        Me.Label120.Text = ""
         '
         'DateTimePicker1
         '
