@@ -696,22 +696,22 @@
         '
         'Column7
         '
-        Me.Column7.HeaderText = "السعر"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "الخصم"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "المستودع"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column14
@@ -721,7 +721,7 @@
         '
         'Column15
         '
-        Me.Column15.HeaderText = "الوصف"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column6
@@ -731,7 +731,7 @@
         '
         'Column1
         '
-        Me.Column1.HeaderText = "رمز المادة"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column16
@@ -741,22 +741,22 @@
         '
         'Column2
         '
-        Me.Column2.HeaderText = "اسم المادة"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "تاريخ الصلاحية"
+        Me.Column17.HeaderText = ""
         Me.Column17.Name = "Column17"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "الكمية"
+        Me.Column3.HeaderText = ""
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "الوحدة"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
@@ -766,7 +766,7 @@
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'GroupBox3
@@ -997,7 +997,7 @@
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = ""
         Me.Column24.Name = "Column24"
         '
         'DataGridViewTextBoxColumn4
@@ -1132,12 +1132,12 @@
         '
         'Column30
         '
-        Me.Column30.HeaderText = "اسم المادة"
+        Me.Column30.HeaderText = ""
         Me.Column30.Name = "Column30"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "الوحدة"
+        Me.Column31.HeaderText = ""
         Me.Column31.Name = "Column31"
         '
         'Column32
@@ -1147,22 +1147,22 @@
         '
         'Column33
         '
-        Me.Column33.HeaderText = "باركود 2"
+        Me.Column33.HeaderText = ""
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "وحدة 2"
+        Me.Column34.HeaderText = ""
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = "باركود 3"
+        Me.Column35.HeaderText = ""
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = "وحدة 3"
+        Me.Column36.HeaderText = ""
         Me.Column36.Name = "Column36"
         '
         'TextBox11

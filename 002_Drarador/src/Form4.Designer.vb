@@ -440,7 +440,7 @@
         '
         'Column1
         '
-        Me.Column1.HeaderText = "رمز المادة"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'DataGridViewTextBoxColumn1

@@ -1521,12 +1521,12 @@ Partial Class Form74
         '
         'Column1
         '
-        Me.Column1.HeaderText = "رمز المادة"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "اسم المادة"
+        Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"
         '
         'Column3
@@ -1536,7 +1536,7 @@ Partial Class Form74
         '
         'Column4
         '
-        Me.Column4.HeaderText = "الوحدة"
+        Me.Column4.HeaderText = ""
         Me.Column4.Name = "Column4"
         '
         'Column5
@@ -1551,7 +1551,7 @@ Partial Class Form74
         '
         'Column15
         '
-        Me.Column15.HeaderText = "الوصف"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column16
@@ -1561,17 +1561,17 @@ Partial Class Form74
         '
         'Column7
         '
-        Me.Column7.HeaderText = "السعر"
+        Me.Column7.HeaderText = "الكمية الحالية"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "الخصم"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الوحدة"
         Me.Column10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn16
@@ -1581,7 +1581,7 @@ Partial Class Form74
         '
         'Column11
         '
-        Me.Column11.HeaderText = "المستودع"
+        Me.Column11.HeaderText = "الوحدة 2"
         Me.Column11.Name = "Column11"
         '
         'Column12
@@ -1746,12 +1746,12 @@ Partial Class Form74
         '
         'Column30
         '
-        Me.Column30.HeaderText = "اسم المادة"
+        Me.Column30.HeaderText = ""
         Me.Column30.Name = "Column30"
         '
         'Column31
         '
-        Me.Column31.HeaderText = "الوحدة"
+        Me.Column31.HeaderText = ""
         Me.Column31.Name = "Column31"
         '
         'Column32
@@ -1761,12 +1761,12 @@ Partial Class Form74
         '
         'Column33
         '
-        Me.Column33.HeaderText = "باركود 2"
+        Me.Column33.HeaderText = ""
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = "وحدة 2"
+        Me.Column34.HeaderText = ""
         Me.Column34.Name = "Column34"
         '
         'DataGridView3
@@ -1796,7 +1796,7 @@ Partial Class Form74
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = "الحساب"
         Me.Column24.Name = "Column24"
         '
         'Column25
@@ -1816,17 +1816,17 @@ Partial Class Form74
         '
         'Column40
         '
-        Me.Column40.HeaderText = "سعر الموزع"
+        Me.Column40.HeaderText = "رمز المادة"
         Me.Column40.Name = "Column40"
         '
         'Column41
         '
-        Me.Column41.HeaderText = "سعر التصدير"
+        Me.Column41.HeaderText = "اسم المادة"
         Me.Column41.Name = "Column41"
         '
         'Column42
         '
-        Me.Column42.HeaderText = "سعر المفرق"
+        Me.Column42.HeaderText = ""
         Me.Column42.Name = "Column42"
         '
         'Column43
@@ -1836,17 +1836,17 @@ Partial Class Form74
         '
         'Column44
         '
-        Me.Column44.HeaderText = "بعد الضريبة"
+        Me.Column44.HeaderText = ""
         Me.Column44.Name = "Column44"
         '
         'Column46
         '
-        Me.Column46.HeaderText = "الوسطي"
+        Me.Column46.HeaderText = ""
         Me.Column46.Name = "Column46"
         '
         'Column47
         '
-        Me.Column47.HeaderText = "آخر شراء"
+        Me.Column47.HeaderText = ""
         Me.Column47.Name = "Column47"
         '
         'Process1

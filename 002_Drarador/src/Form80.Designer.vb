@@ -518,27 +518,27 @@ Partial Class Form80
         '
         'Column7
         '
-        Me.Column7.HeaderText = "السعر"
+        Me.Column7.HeaderText = "رمز المادة"
         Me.Column7.Name = "Column7"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "رمز المادة"
+        Me.Column1.HeaderText = "اسم المادة"
         Me.Column1.Name = "Column1"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "الخصم"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = ""
         Me.Column9.Name = "Column9"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "الوصف"
+        Me.Column15.HeaderText = "الإجمالي"
         Me.Column15.Name = "Column15"
         '
         'Column16
@@ -548,7 +548,7 @@ Partial Class Form80
         '
         'Column2
         '
-        Me.Column2.HeaderText = "اسم المادة"
+        Me.Column2.HeaderText = "الكمية"
         Me.Column2.Name = "Column2"
         '
         'Column3
@@ -558,7 +558,7 @@ Partial Class Form80
         '
         'Column4
         '
-        Me.Column4.HeaderText = "الوحدة"
+        Me.Column4.HeaderText = "السعر"
         Me.Column4.Name = "Column4"
         '
         'Column5
@@ -568,7 +568,7 @@ Partial Class Form80
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column13
