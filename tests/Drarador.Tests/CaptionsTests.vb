@@ -61,7 +61,6 @@ Public Class CaptionsTests
                     opened.Close()
                     opened.Dispose()
                 Next
-                If Not f.IsDisposed Then f.Dispose()
             Next
         End Using
         Assert.True(named.Count = 0, "texts that are the control's name: " & String.Join(", ", named))
