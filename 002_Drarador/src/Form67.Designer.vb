@@ -665,7 +665,7 @@ Partial Class Form67
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 6
-        Me.Label34.Text = "متابعة"
+        Me.Label34.Text = "حفظ"
         '
         'Label29
         '
@@ -2334,7 +2334,7 @@ Partial Class Form67
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "متابعة"
+        Me.ToolStripMenuItem2.Text = "حفظ"
         '
         'ToolStripMenuItem3
         '
