@@ -2133,7 +2133,7 @@ Partial Class Form251
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 102
-        Me.Label90.Text = "حساب الباقي النقدي"
+        Me.Label90.Text = ""
         '
         'DateTimePicker1
         '
@@ -3499,6 +3499,7 @@ Partial Class Form251
         '
         Me.ComboBox1.Location = New System.Drawing.Point(824, 2437)
         Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 208
         '
@@ -3625,7 +3626,7 @@ Partial Class Form251
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 224
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '

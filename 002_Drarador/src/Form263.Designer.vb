@@ -1123,6 +1123,7 @@ Partial Class Form263
         Me.ComboBox1.Items.AddRange(New Object() {"آجل", "نقدي", "بطاقة"})
         Me.ComboBox1.Location = New System.Drawing.Point(764, 316)
         Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 15
         '
@@ -1249,7 +1250,7 @@ Partial Class Form263
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 31
-        Me.Label30.Text = "أجور النقل"
+        Me.Label30.Text = ""
         '
         'ComboBox2
         '
@@ -1409,7 +1410,7 @@ Partial Class Form263
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 52
-        Me.Label120.Text = "جوال الزبون"
+        Me.Label120.Text = ""
         '
         'ComboBox10
         '
@@ -3334,7 +3335,7 @@ Partial Class Form263
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 197
-        Me.Label14.Text = "رقم الجوال"
+        Me.Label14.Text = ""
         '
         'TextBox43
         '

@@ -428,7 +428,7 @@
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 34
-        Me.Label13.Text = "فئة السعر"
+        Me.Label13.Text = ""
         '
         'DataGridView1
         '
@@ -442,7 +442,7 @@
         '
         'Column1
         '
-        Me.Column1.HeaderText = "رمز المادة"
+        Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
         '
         'DataGridViewTextBoxColumn1
