@@ -275,7 +275,7 @@ Partial Class Form120
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(200, 60)
         Me.GroupPanel1.TabIndex = 1
-        Me.GroupPanel1.Text = ""
+        Me.GroupPanel1.Text = "سندات بنفس المرجع"
         Me.GroupPanel1.Visible = False
         '
         'ListView3
@@ -687,7 +687,7 @@ Partial Class Form120
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "رقم المرجع"
         Me.Column12.Name = "Column12"
         '
         'Column3
@@ -702,7 +702,7 @@ Partial Class Form120
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "نوع الفاتورة"
         Me.Column17.Name = "Column17"
         '
         'Column10
@@ -727,7 +727,7 @@ Partial Class Form120
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "اسم الحساب"
         Me.Column16.Name = "Column16"
         '
         'Column9
@@ -737,17 +737,17 @@ Partial Class Form120
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "قيمة الضريبة"
         Me.Column15.Name = "Column15"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "مركز الكلفة"
         Me.Column6.Name = "Column6"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "المبلغ المعادل"
         Me.Column4.Name = "Column4"
         '
         'DataGridViewTextBoxColumn6
@@ -789,7 +789,7 @@ Partial Class Form120
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(272, 86)
         Me.GroupBox3.TabIndex = 40
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1113,7 +1113,7 @@ Partial Class Form120
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 56
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button1
@@ -1249,7 +1249,7 @@ Partial Class Form120
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "قيد محذوف"
         '
         'ToolStripLabel4
         '
@@ -1269,12 +1269,12 @@ Partial Class Form120
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = ""
+        Me.ToolStripButton11.Text = "حفظ كمسودة"
         '
         'ToolStripLabel9
         '
         Me.ToolStripLabel9.Name = "ToolStripLabel9"
-        Me.ToolStripLabel9.Text = ""
+        Me.ToolStripLabel9.Text = "مسودة"
         '
         'ToolStripButton2
         '
@@ -1304,7 +1304,7 @@ Partial Class Form120
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = ""
+        Me.ToolStripLabel7.Text = "المستخدم"
         '
         'ToolStripLabel8
         '
