@@ -243,7 +243,7 @@ Partial Class Form116
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 0
-        Me.RadioButton4.Text = ""
+        Me.RadioButton4.Text = "تفصيلي"
         '
         'RadioButton5
         '
@@ -251,7 +251,7 @@ Partial Class Form116
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 1
-        Me.RadioButton5.Text = ""
+        Me.RadioButton5.Text = "إجمالي"
         '
         'CheckBox1
         '
@@ -259,7 +259,7 @@ Partial Class Form116
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 4
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "تدقيق"
         '
         'Label7
         '
@@ -389,12 +389,12 @@ Partial Class Form116
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = ""
+        Me.DataGridViewTextBoxColumn19.HeaderText = "مدين"
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = ""
+        Me.DataGridViewTextBoxColumn20.HeaderText = "دائن"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
@@ -424,42 +424,42 @@ Partial Class Form116
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "الكمية الفرعية"
         Me.Column13.Name = "Column13"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة الفرعية"
         Me.Column6.Name = "Column6"
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "السعر"
         Me.Column16.Name = "Column16"
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "الخصم"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "السعر بعد الخصم"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الإجمالي"
         Me.Column5.Name = "Column5"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "العملة"
         Me.Column11.Name = "Column11"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "سعر الصرف"
         Me.Column9.Name = "Column9"
         '
         'Column7
@@ -499,12 +499,12 @@ Partial Class Form116
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "الزبون"
         Me.Column22.Name = "Column22"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "التدقيق"
         Me.Column17.Name = "Column17"
         '
         'Column20
