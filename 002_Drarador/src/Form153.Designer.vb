@@ -290,7 +290,7 @@ Partial Class Form153
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = ""
+        Me.RadioButton1.Text = "يحتوي"
         '
         'RadioButton2
         '
@@ -332,7 +332,7 @@ Partial Class Form153
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 1
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "يحتوي"
         '
         'RadioButton7
         '
@@ -340,7 +340,7 @@ Partial Class Form153
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 2
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "مطابق"
         '
         'Button2
         '
@@ -399,7 +399,7 @@ Partial Class Form153
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 13
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "إخفاء الحسابات الرئيسية"
         '
         'CheckBox4
         '
@@ -511,27 +511,27 @@ Partial Class Form153
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "رمز المادة"
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "اسم المادة"
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "الكمية"
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "متوسط التكلفة"
         Me.Column18.Name = "Column18"
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "القيمة"
         Me.Column19.Name = "Column19"
         '
         'Label45
@@ -625,7 +625,7 @@ Partial Class Form153
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 0
-        Me.RadioButton5.Text = ""
+        Me.RadioButton5.Text = "مطابق"
         '
         'RadioButton4
         '
@@ -817,7 +817,7 @@ Partial Class Form153
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 56
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إظهار الأرصدة الصفرية"
         '
         'DataGridView1
         '
@@ -871,7 +871,7 @@ Partial Class Form153
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "نوع الحساب"
         Me.Column6.Name = "Column6"
         '
         'Column7
