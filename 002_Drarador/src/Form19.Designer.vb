@@ -354,42 +354,42 @@ Partial Class Form19
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "التاريخ"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "مدين"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "دائن"
         Me.Column12.Name = "Column12"
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الحساب"
         Me.Column19.Name = "Column19"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "البيان"
         Me.Column13.Name = "Column13"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "الرصيد"
         Me.Column20.Name = "Column20"
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "العملة"
         Me.Column8.Name = "Column8"
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "سعر الصرف"
         Me.Column15.Name = "Column15"
         '
         'Column3
@@ -399,12 +399,12 @@ Partial Class Form19
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "النوع"
         Me.Column14.Name = "Column14"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "رقم السند"
         Me.Column17.Name = "Column17"
         '
         'Panel3
@@ -428,12 +428,12 @@ Partial Class Form19
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = ""
+        Me.DataGridViewTextBoxColumn20.HeaderText = "اسم الحساب"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = ""
+        Me.DataGridViewTextBoxColumn21.HeaderText = "رمز الحساب"
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'Column30
@@ -453,22 +453,22 @@ Partial Class Form19
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "مجموع المدين"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "مجموع الدائن"
         Me.Column5.Name = "Column5"
         '
         'Column31
         '
-        Me.Column31.HeaderText = ""
+        Me.Column31.HeaderText = "الرصيد المدين"
         Me.Column31.Name = "Column31"
         '
         'Column32
         '
-        Me.Column32.HeaderText = ""
+        Me.Column32.HeaderText = "الرصيد الدائن"
         Me.Column32.Name = "Column32"
         '
         'Column33
@@ -734,7 +734,7 @@ Partial Class Form19
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 44
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "مع المجاميع"
         Me.RadioButton6.Checked = True
         '
         'RadioButton7
@@ -743,7 +743,7 @@ Partial Class Form19
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 45
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "بدون المجاميع"
         '
         'CheckBox3
         '
@@ -751,7 +751,7 @@ Partial Class Form19
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 46
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "إظهار العملة"
         '
         'TextBox2
         '
@@ -866,7 +866,7 @@ Partial Class Form19
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 0
-        Me.RadioButton1.Text = ""
+        Me.RadioButton1.Text = "الحركات المدينة"
         '
         'RadioButton2
         '
@@ -874,7 +874,7 @@ Partial Class Form19
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 1
-        Me.RadioButton2.Text = ""
+        Me.RadioButton2.Text = "الحركات الدائنة"
         '
         'RadioButton3
         '
@@ -882,7 +882,7 @@ Partial Class Form19
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = ""
+        Me.RadioButton3.Text = "كل الحركات"
         '
         'Process1
         '
