@@ -353,7 +353,7 @@ Partial Class Form6
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 12
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label75
@@ -426,7 +426,7 @@ Partial Class Form6
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 21
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -467,7 +467,7 @@ Partial Class Form6
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 26
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "حساب غير موجود"
         '
         'Label84
         '
@@ -531,7 +531,7 @@ Partial Class Form6
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إظهار الرصيد"
         '
         'Label11
         '
@@ -683,7 +683,7 @@ Partial Class Form6
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 53
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -718,7 +718,7 @@ Partial Class Form6
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
         Me.GroupBox2.TabIndex = 56
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -822,7 +822,7 @@ Partial Class Form6
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 67
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -950,7 +950,7 @@ Partial Class Form6
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 79
-        Me.Button51.Text = ""
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -1083,7 +1083,7 @@ Partial Class Form6
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 89
-        Me.Label19.Text = ""
+        Me.Label19.Text = "لا يوجد سند بهذا الرقم"
         '
         'Label89
         '
@@ -1286,7 +1286,7 @@ Partial Class Form6
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 115
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "الحساب الرئيسي"
         Me.GroupBox5.Visible = False
         '
         'Label50
@@ -1319,7 +1319,7 @@ Partial Class Form6
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 118
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label52
@@ -1360,7 +1360,7 @@ Partial Class Form6
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 123
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label56
@@ -1423,7 +1423,7 @@ Partial Class Form6
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 131
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Label48
@@ -1479,7 +1479,7 @@ Partial Class Form6
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox10.TabIndex = 138
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label63
