@@ -295,7 +295,7 @@ Partial Class Form101
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 0
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label30
@@ -336,7 +336,7 @@ Partial Class Form101
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 5
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -406,7 +406,7 @@ Partial Class Form101
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 14
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Label59
@@ -461,7 +461,7 @@ Partial Class Form101
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 21
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
@@ -724,7 +724,7 @@ Partial Class Form101
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 54
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -797,7 +797,7 @@ Partial Class Form101
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 63
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -838,7 +838,7 @@ Partial Class Form101
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 68
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "حساب غير موجود"
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -936,7 +936,7 @@ Partial Class Form101
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 80
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -1267,7 +1267,7 @@ Partial Class Form101
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 121
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
         '
         'Label37
@@ -1302,7 +1302,7 @@ Partial Class Form101
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
         Me.GroupBox2.TabIndex = 124
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -1395,7 +1395,7 @@ Partial Class Form101
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
-        Me.Label44.Text = ""
+        Me.Label44.Text = "عرض الحسابات"
         '
         'GroupBox3
         '
@@ -1406,7 +1406,7 @@ Partial Class Form101
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 135
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1593,7 +1593,7 @@ Partial Class Form101
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 150
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label50

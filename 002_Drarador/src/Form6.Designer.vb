@@ -1286,7 +1286,7 @@ Partial Class Form6
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 115
-        Me.GroupBox5.Text = "الحساب الرئيسي"
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label50
