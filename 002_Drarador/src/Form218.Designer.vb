@@ -220,17 +220,17 @@
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "المبلغ"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "الحساب"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "البيان"
         Me.Column13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn1
@@ -266,7 +266,7 @@
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 10
-        Me.Label1.Text = ""
+        Me.Label1.Text = "عرض الحسابات"
         '
         'ComboBox1
         '
