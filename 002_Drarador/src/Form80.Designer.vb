@@ -190,7 +190,7 @@ Partial Class Form80
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(272, 54)
         Me.GroupBox3.TabIndex = 0
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن مادة"
         Me.GroupBox3.Visible = False
         '
         'ComboBox5
@@ -304,7 +304,7 @@ Partial Class Form80
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox5.TabIndex = 13
-        Me.CheckBox5.Text = ""
+        Me.CheckBox5.Text = "يبدأ بـ"
         '
         'Button1
         '
@@ -394,7 +394,7 @@ Partial Class Form80
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(216, 123)
         Me.GroupBox14.TabIndex = 23
-        Me.GroupBox14.Text = ""
+        Me.GroupBox14.Text = "اختيار المستودع"
         Me.GroupBox14.Visible = False
         '
         'ListBox12
@@ -563,7 +563,7 @@ Partial Class Form80
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الإجمالي"
         Me.Column5.Name = "Column5"
         '
         'Column10
@@ -573,17 +573,17 @@ Partial Class Form80
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "تاريخ الصلاحية"
         Me.Column13.Name = "Column13"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "المستودع"
         Me.Column6.Name = "Column6"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "الموقع"
         Me.Column12.Name = "Column12"
         '
         'Column14
@@ -765,7 +765,7 @@ Partial Class Form80
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم"
         '
         'ToolStripLabel9
         '
