@@ -241,7 +241,7 @@ Partial Class Form8
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 1
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "حساب غير موجود"
         '
         'Label84
         '
@@ -558,7 +558,7 @@ Partial Class Form8
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 41
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إرسال رسالة للزبون"
         '
         'TextBox6
         '
@@ -621,7 +621,7 @@ Partial Class Form8
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 49
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label49
@@ -654,7 +654,7 @@ Partial Class Form8
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 52
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label2
@@ -695,7 +695,7 @@ Partial Class Form8
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 57
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -847,7 +847,7 @@ Partial Class Form8
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 76
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -1146,7 +1146,7 @@ Partial Class Form8
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
         Me.GroupBox3.TabIndex = 108
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1194,7 +1194,7 @@ Partial Class Form8
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 109
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -1227,7 +1227,7 @@ Partial Class Form8
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 112
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'Label7
