@@ -319,7 +319,7 @@ Partial Class Form16
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton6
         '
@@ -327,7 +327,7 @@ Partial Class Form16
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 1
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "يحتوي"
         '
         'Panel2
         '
@@ -579,7 +579,7 @@ Partial Class Form16
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "الفرع"
         Me.Column16.Name = "Column16"
         '
         'Column8
@@ -589,17 +589,17 @@ Partial Class Form16
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "نوع الفاتورة"
         Me.Column5.Name = "Column5"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "مدقق"
         Me.Column4.Name = "Column4"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "المدقق"
         Me.Column11.Name = "Column11"
         '
         'Column10

@@ -258,7 +258,7 @@ Partial Class Form17
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 21
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إظهار الحسابات الصفرية"
         '
         'GroupBox1
         '
