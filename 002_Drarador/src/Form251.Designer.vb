@@ -1972,7 +1972,7 @@ Partial Class Form251
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 81
-        Me.Label67.Text = "نسخ"
+        Me.Label67.Text = "نسخ الاسم"
         '
         'TextBox32
         '
@@ -2264,17 +2264,17 @@ Partial Class Form251
         '
         'ColumnHeader32
         '
-        Me.ColumnHeader32.Text = ""
+        Me.ColumnHeader32.Text = "رقم الجوال"
         Me.ColumnHeader32.Width = 100
         '
         'ColumnHeader33
         '
-        Me.ColumnHeader33.Text = ""
+        Me.ColumnHeader33.Text = "الاسم"
         Me.ColumnHeader33.Width = 100
         '
         'ColumnHeader35
         '
-        Me.ColumnHeader35.Text = ""
+        Me.ColumnHeader35.Text = "رقم العضوية"
         Me.ColumnHeader35.Width = 100
         '
         'CheckBox6
