@@ -345,7 +345,7 @@ Partial Class Form116
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 15
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "حذف قيود المبيعات بلا فاتورة"
         '
         'PictureBox1
         '
@@ -656,7 +656,7 @@ Partial Class Form116
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 27
-        Me.RadioButton3.Text = ""
+        Me.RadioButton3.Text = "كل الحركات"
         '
         'RadioButton2
         '
@@ -664,7 +664,7 @@ Partial Class Form116
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 28
-        Me.RadioButton2.Text = ""
+        Me.RadioButton2.Text = "الحركات الدائنة"
         '
         'RadioButton1
         '
@@ -672,7 +672,7 @@ Partial Class Form116
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 29
-        Me.RadioButton1.Text = ""
+        Me.RadioButton1.Text = "الحركات المدينة"
         '
         'TextBox2
         '
@@ -742,7 +742,7 @@ Partial Class Form116
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 0
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "يحتوي"
         '
         'RadioButton8
         '
@@ -750,7 +750,7 @@ Partial Class Form116
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 1
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "مطابق"
         '
         'Label5
         '

@@ -641,7 +641,7 @@ Partial Class Form153
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 34
-        Me.RadioButton9.Text = ""
+        Me.RadioButton9.Text = "ترحيل الجرد الإلكتروني لكل مادة"
         '
         'Label25
         '
@@ -1161,7 +1161,7 @@ Partial Class Form153
         Me.RadioButton10.Name = "RadioButton10"
         Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton10.TabIndex = 82
-        Me.RadioButton10.Text = ""
+        Me.RadioButton10.Text = "ترحيل الجرد الإلكتروني إجمالي"
         '
         'Process1
         '
