@@ -431,7 +431,7 @@
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "بيان السطر"
         Me.Column20.Name = "Column20"
         '
         'Column6
