@@ -59,17 +59,18 @@ Public Class SalesTests
             card.Close()
         End If
         ' The base currency (File options), the invoice options' accounts (sales, discount, transport, receivables, cash
-        ' box, goods delivery) and the point of sale's (discount, cash box, sales), as they were again after the test.
-        was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas249, bas183, bas162, bas163, bas652, bas42}
+        ' box, goods delivery), the point of sale's (discount, cash box, sales) and the sale of a quantity run out (bas417,
+        ' which a new company's upgrade steps set to "0": the item has no stock), as they were again after the test.
+        was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas249, bas183, bas162, bas163, bas652, bas42, bas417}
         If bas42 = "" Then bas42 = CStr(Rows("select * from currency").First()("cname"))
         m_sel = Acc("2301") : m_sdis_s = Acc("2305") : m_tran_s = Acc("2305") : d_payment = Acc("2304") : selbox = Acc("2304")
-        bas249 = Acc("2303") : bas183 = Acc("2305") : bas162 = Acc("2304") : bas163 = Acc("2301")
+        bas249 = Acc("2303") : bas183 = Acc("2305") : bas162 = Acc("2304") : bas163 = Acc("2301") : bas417 = "1"
         boxes.Texts.Clear()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_sel = was(0) : m_sdis_s = was(1) : m_tran_s = was(2) : d_payment = was(3) : selbox = was(4)
-        bas249 = was(5) : bas183 = was(6) : bas162 = was(7) : bas163 = was(8) : bas652 = was(9) : bas42 = was(10)
+        bas249 = was(5) : bas183 = was(6) : bas162 = was(7) : bas163 = was(8) : bas652 = was(9) : bas42 = was(10) : bas417 = was(11)
         ProgramFixture.CloseOpened(before)
         boxes.Dispose()
     End Sub
