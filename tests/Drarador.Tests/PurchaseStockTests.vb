@@ -92,6 +92,115 @@ Public Class PurchaseStockTests
         Assert.Equal({"B26G1|مجموعة كراسي", "B26G2|مجموعة طاولات"}, saved.Select(Function(r) r("taa02").ToString & "|" & r("taa03").ToString).ToArray())
     End Sub
 
+    ' Invoices > costing invoice (Form4): the item's movement out is written in the out-store (ComboBox1) and the
+    ' movement in in the in-store (ComboBox2).
+    <Fact>
+    Public Sub ACostingInvoiceMovesTheItemFromTheOutStoreToTheInStore()
+        Dim f = Company()
+        Dim stores = TwoStores()
+        Dim acc = Accounts(f)
+        Dim item = NewItem(f, "B26C1", "كرسي تكليف ب26")
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form4", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0412")), Form4)
+                        c.TextBox1.Text = item
+                        Raise(c.TextBox1, "OnLeave", EventArgs.Empty)
+                        c.ComboBox1.Text = stores(0) : c.ComboBox2.Text = stores(1)
+                        c.ComboBox7.Text = acc(0) : c.ComboBox3.Text = acc(1) : c.ComboBox4.Text = acc(2)
+                        c.DataGridView1.Rows(0).Cells(0).Value = Today
+                        c.DataGridView1.Rows(0).Cells(1).Value = acc(3)
+                        c.DataGridView1.Rows(0).Cells(4).Value = "30"
+                        c.ToolStripButton2.PerformClick()
+                        Assert.Contains("لقد تم إضافة الفاتورة بنجاح ", boxes.Texts)
+                    End Sub)
+        Dim moves = Rows("select * from " & Modify_table(Modify_table(Modify_table(item))) & " order by serial")
+        Assert.Equal(stores(0), CStr(moves.Single(Function(r) CStr(r("bkind")) = "تكليف إخراج")("s_house")))
+        Assert.Equal(stores(1), CStr(moves.Single(Function(r) CStr(r("bkind")) = "تكليف إدخال")("s_house")))
+    End Sub
+
+    ' Industry > manufacturing invoice (Form74): a saved invoice is brought back by its number with its raw
+    ' material in its columns (code, name, quantity), the made item is stored in the invoice's store, and the
+    ' item card opened from the raw line (Form27) shows that item.
+    <Fact>
+    Public Sub AManufacturingInvoiceIsBroughtBackByItsNumber()
+        Dim f = Company()
+        Dim stores = TwoStores()
+        Dim acc = Accounts(f)
+        Dim raw = NewItem(f, "B26R1", "خشب تصنيع ب26")
+        Dim made = NewItem(f, "B26M1", "طاولة تصنيع ب26")
+        WithScreens(Sub(boxes)
+                        Dim m = CType(Opened("Form74", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0410")), Form74)
+                        m.TextBox1.Text = acc(0) : m.TextBox2.Text = acc(1)
+                        m.ComboBox1.Text = stores(0) : m.ComboBox2.Text = stores(1)
+                        Edit(m.DataGridView1, "Column6", "B26R1")
+                        Edit(m.DataGridView1, "Column2", "2")
+                        Edit(m.DataGridView1, "Column4", "3")
+                        Edit(m.DataGridView4, "Column40", "B26M1")
+                        Edit(m.DataGridView4, "Column42", "1")
+                        Edit(m.DataGridView4, "Column44", "6")
+                        m.ToolStripButton2.PerformClick()
+                        Dim number = CStr(Rows("select * from bill9 where bill940 = 'B26R1'").Last()("bill901"))
+                        m.ToolStripButton1.PerformClick()
+                        m.ToolStripTextBox1.Text = CStr(Val(number))
+                        Raise(m.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                        Dim line = m.DataGridView1.Rows(0)
+                        Assert.Equal({"B26R1", "خشب تصنيع ب26", "2"}, {CStr(line.Cells("Column6").Value), CStr(line.Cells("Column1").Value), CStr(line.Cells("Column2").Value)})
+                        m.DataGridView1.CurrentCell = line.Cells("Column6")
+                        Dim card = CType(Opened("Form27", Sub() m.ToolStripMenuItem29.PerformClick()), Form27)
+                        Assert.Equal("B26R1", card.TextBox19.Text)
+                    End Sub)
+        Dim moves = Rows("select * from " & Modify_table(Modify_table(Modify_table(made))))
+        Assert.Equal(stores(1), CStr(moves.Single(Function(r) CStr(r("bkind")) = "تصنيع إدخال")("s_house")))
+    End Sub
+
+    ' A second store beside the company's first (as FormEventsBTests adds that one); the two store names.
+    Private Function TwoStores() As String()
+        If Rows("select * from stores1 where sname = 'B26 مستودع'").Count = 0 Then
+            Call New Form62().insert_record1("stores1", "2", "B26 مستودع", "", "0", "B26 store", "", "")
+        End If
+        Return {CStr(Rows("select * from stores1 where sname <> 'B26 مستودع' order by serial").First()("sname")), "B26 مستودع"}
+    End Function
+
+    ' An item made in the items directory (Form231) as FormEventsBTests makes one (after Accounts); its full
+    ' name (mcom).
+    Private Function NewItem(f As Form1, code As String, name As String) As String
+        Dim said As String = ""
+        If Rows("select * from treetable1 where mnumber = '" & code & "'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = code : d.TextBox18.Text = name : d.TextBox6.Text = "3"
+                            ' The goods-at-end account: the trading account the test made first.
+                            d.ComboBox7.Text = CStr(Rows("select * from treetable where anumber = '2621'").Single()("acom"))
+                            d.ToolStripButton2.PerformClick()
+                            said = String.Join(" // ", boxes.Texts)
+                        End Sub)
+        End If
+        Dim found = Rows("select * from treetable1 where mnumber = '" & code & "'")
+        Assert.True(found.Count = 1, "item not made: " & said)
+        Return CStr(found(0)("mcom"))
+    End Function
+
+    ' Accounts made in the chart of accounts (Form113): two trading accounts (out and in), a cash box and an
+    ' expense; their full names (acom).
+    Private Function Accounts(f As Form1) As String()
+        Dim made As New List(Of String)
+        For Each a In {"2621:اخراج مواد ب26:متاجرة", "2622:ادخال مواد ب26:متاجرة", "2623:صندوق ب26:ميزانية", "2624:مصاريف ب26:أرباح وخسائر"}
+            Dim p = a.Split(":"c)
+            If Rows("select * from treetable where anumber = '" & p(0) & "'").Count = 0 Then
+                WithScreens(Sub()
+                                Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                t.ToolStripButton1.PerformClick()
+                                t.TextBox1.Text = p(0) : t.TextBox2.Text = p(1) : t.ComboBox1.Text = p(2)
+                                t.ToolStripButton2.PerformClick()
+                            End Sub)
+            End If
+            made.Add(CStr(Rows("select * from treetable where anumber = '" & p(0) & "'").Single()("acom")))
+        Next
+        Return made.ToArray()
+    End Function
+
     ' The company as FormEventsBTests makes it first: the financial year's start saved in File options and a store.
     Private Function Company() As Form1
         Dim f = program.MainForm()
