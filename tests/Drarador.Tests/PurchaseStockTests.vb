@@ -152,6 +152,67 @@ Public Class PurchaseStockTests
         Assert.Equal(stores(1), CStr(moves.Single(Function(r) CStr(r("bkind")) = "تصنيع إدخال")("s_house")))
     End Sub
 
+    ' Invoices > purchase invoice (Form115): two lines bought on credit credit the supplier's account with their
+    ' total; the invoice opened by its number is printed (the preview opens) and deleted, and its lines go with it.
+    ' The invoice options a new company leaves empty (bas10, bas134) are given as Form72 saves them, and the base
+    ' currency (bas42) as File options saves it, while the invoice runs; the print reads bas66 as a new company has it.
+    <Fact>
+    Public Sub APurchaseInvoiceCreditsItsSupplierAndIsDeleted()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        Dim pen = NewItem(f, "B26P1", "قلم شراء ب26")
+        Dim book = NewItem(f, "B26P2", "دفتر شراء ب26")
+        If Rows("select * from treetable where anumber = '2625'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            t.ToolStripButton1.PerformClick()
+                            t.TextBox1.Text = "2625" : t.TextBox2.Text = "مورد شراء ب26" : t.ComboBox1.Text = "ميزانية"
+                            t.RadioButton7.Checked = True
+                            t.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Dim supplier = CStr(Rows("select * from treetable where anumber = '2625'").Single()("acom"))
+        Dim was = {bas10, bas134, bas42}
+        bas10 = "0" : bas134 = "0"
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        Try
+            WithScreens(Sub(boxes)
+                            Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                            Dim g = p.DataGridView1
+                            For Each line In {"0|B26P1|5|2", "1|B26P2|3|4"}
+                                Dim v = line.Split("|"c)
+                                Edit(g, "Column1", v(1), CInt(v(0)))
+                                ' The item is looked up when the grid's second column is edited.
+                                If g.Columns(1).Name <> "Column1" Then Edit(g, g.Columns(1).Name, "1", CInt(v(0)))
+                                Edit(g, "Column3", v(2), CInt(v(0)))
+                                Edit(g, "Column7", v(3), CInt(v(0)))
+                            Next
+                            p.ComboBox7.Text = acc(0)
+                            p.TextBox2.Text = supplier
+                            Raise(p.TextBox2, "OnLeave", EventArgs.Empty)
+                            p.ComboBox1.Text = "آجل"
+                            p.ToolStripButton2.PerformClick()
+                            Dim number = CStr(Rows("select * from bill where material = '" & pen & "'").Last()("bnumber"))
+                            Dim ledger = Rows("select * from " & Modify_table(Modify_table(Modify_table(supplier))) & " where bnumber = '" & CStr(Val(number)) & "'")
+                            Assert.Equal(22D, ledger.Sum(Function(r) CDec(Val(CStr(r("credit"))))))
+                            p.ToolStripTextBox1.Text = CStr(Val(number))
+                            Raise(p.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                            ' The report wizard (Form69, from the main window's picture) makes the report headers the print reads.
+                            Opened("Form69", Sub() Raise(CType(f.Controls.Find("PictureBox3", True).Single(), Control), "OnDoubleClick", EventArgs.Empty)).Close()
+                            Using dialogs As New PrintDialogs
+                                boxes.Texts.Clear()
+                                Dim preview = Opened("Form76", Sub() p.ToolStripButton4.PerformClick(), String.Join(" // ", boxes.Texts))
+                                preview.Close()
+                            End Using
+                            p.ToolStripButton3.PerformClick()
+                            Assert.Empty(Rows("select * from bill where bnumber = '" & number & "'"))
+                            Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("-100"))
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas134 = was(1) : bas42 = was(2)
+        End Try
+    End Sub
+
     ' A second store beside the company's first (as FormEventsBTests adds that one); the two store names.
     Private Function TwoStores() As String()
         If Rows("select * from stores1 where sname = 'B26 مستودع'").Count = 0 Then
@@ -233,23 +294,42 @@ Public Class PurchaseStockTests
         End Using
     End Sub
 
-    Private Shared Function Opened(screen As String, action As Action) As Form
+    Private Shared Function Opened(screen As String, action As Action, Optional said As String = "") As Form
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()
         action()
         Application.DoEvents()
         Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
-        Assert.True(found.Count = 1, screen & " did not open")
+        Assert.True(found.Count = 1, screen & " did not open " & said)
         Return found(0)
     End Function
 
-    ' Types the text into the cell of the grid's first row, as a user does.
-    Private Shared Sub Edit(g As DataGridView, column As String, text As String)
-        g.CurrentCell = g.Rows(0).Cells(column)
+    ' Types the text into the cell of the grid's row (the first one unless given), as a user does.
+    Private Shared Sub Edit(g As DataGridView, column As String, text As String, Optional row As Integer = 0)
+        g.CurrentCell = g.Rows(row).Cells(column)
         g.BeginEdit(True)
         g.EditingControl.Text = text
         g.EndEdit()
         Application.DoEvents()
     End Sub
+
+    ' Cancels the print dialog the preview opens once its report is shown.
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
 
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
