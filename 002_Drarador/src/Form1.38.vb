@@ -935,6 +935,10 @@ Partial Public Class Form1
             tahdith173() : tahdith174() : tahdith175() : tahdith176() : tahdith177() : tahdith178() : tahdith179() : tahdith180() : tahdith181()
             tahdith182() : tahdith183() : tahdith184() : tahdith185() : tahdith186() : tahdith187() : tahdith188() : tahdith189() : tahdith190() : tahdith191() : tahdith192() : tahdith193() : tahdith194() : tahdith195() : tahdith196() : tahdith197() : tahdith198()
             tahdith199() : tahdith200() : tahdith201() : tahdith202() : tahdith203() : tahdith204() : tahdith205() : tahdith206()
+            ' The settings no step gives, as Form72's save leaves them untouched: CheckBox48 off (bas16,
+            ' no order numbers) and RadioButton115 "بدون" (bas548).
+            update_record15("basics", "bas16", "0")
+            update_record15("basics1", "bas548", "1")
             tahdith_new = False
 
             Dim acc_new As String = TextBox20.Text.Trim.Split("@"c)(0)
@@ -983,7 +987,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Adds the first user of a new company to user_gaid: every right column takes "1", except the
     ''' limits (own documents only, default branch only, default factory only) that take "0" and the
-    ''' default branch and factory names (uc47, uc49) that stay empty. uc190 "1"
+    ''' default branch and factory names (uc47, uc49) and the store and branch names (uc135, uc172) that
+    ''' stay empty, as Form212 writes them for empty boxes. uc190 "1"
     ''' (active) and uc171 "5" put the user in the log-in list of ComboBox10.
     ''' </summary>
     Sub insert_record_ug(ByVal t1 As String, ByVal t2 As String)
@@ -1008,7 +1013,7 @@ Partial Public Class Form1
                         v = Format(Now(), "yyyy/MM/dd")
                     Case "ucda", "uc36", "uc38"
                         v = "0"
-                    Case "uc47", "uc49", "ucdp"
+                    Case "uc47", "uc49", "ucdp", "uc135", "uc172"
                         v = ""
                     Case "uc171"
                         v = "5"

@@ -13,7 +13,7 @@ Partial Public Class Form256
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Try
-            If bas653 = 1 Then
+            If bas653 = "1" Then
                 ComboBox4.Text = "مشتريات ضريبية"
             Else
                 ComboBox4.Text = "مشتريات غير ضريبية"
