@@ -34,4 +34,43 @@ Public Class NewCompanyTests
         Next
         Assert.Empty(missing)
     End Sub
+
+    ' bas16, which no step gives, is Form72's "0": the items directory (Form62) sets up without A1420.
+    <Fact>
+    Public Sub TheItemsDirectoryOpensWithNoMessage()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0202")
+                Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(x) x.GetType().Name = "Form62")
+                Assert.Empty(boxes.Texts)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' Form117's save writes its journal entry to bond1 (35 values by name; the table has bon1 to bon40): the customer
+    ' account's debit and the fee's credit.
+    <Fact>
+    Public Sub AServiceTransactionSavesItsJournalEntry()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem108")
+                Dim t = Application.OpenForms.OfType(Of Form117)().Single()
+                t.ToolStripButton1.PerformClick()
+                t.TextBox13.Text = "nc117 customer" : t.ComboBox8.Text = "nc117"
+                t.ComboBox1.Text = "nc117 fees" : t.ComboBox2.Text = "nc117 insurance" : t.ComboBox10.Text = "nc117 check" : t.ComboBox3.Text = "nc117 work"
+                t.TextBox7.Text = "nc117 note" : t.TextBox8.Text = "40"
+                t.ToolStripButton2.PerformClick()
+                Application.DoEvents()
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+        Assert.Equal("2", Value("select count(*) from bond1 where declaration like '%/ nc117 note' and bkind = 'قيد'"))
+    End Sub
 End Class
