@@ -633,7 +633,7 @@ Partial Class Form77
         '
         Me.DataGridView3.AllowUserToAddRows = False
         Me.DataGridView3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn39, Me.Column21, Me.Column17, Me.Column18, Me.Column19, Me.Column11, Me.Column8, Me.Column6, Me.Column7, Me.DataGridViewTextBoxColumn40})
+        Me.DataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column21, Me.Column17, Me.Column18, Me.Column19, Me.Column11, Me.Column8, Me.Column6, Me.Column7, Me.DataGridViewTextBoxColumn39, Me.DataGridViewTextBoxColumn40})
         Me.DataGridView3.Location = New System.Drawing.Point(8, 632)
         Me.DataGridView3.Name = "DataGridView3"
         Me.DataGridView3.Size = New System.Drawing.Size(760, 200)
