@@ -261,7 +261,7 @@ Partial Class Form240
         '
         Me.DataGridView2.AllowUserToAddRows = False
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column8, Me.Column18, Me.Column23, Me.Column26, Me.Column19, Me.Column6, Me.Column15, Me.Column16, Me.Column17, Me.Column25, Me.Column5, Me.Column14, Me.Column11, Me.Column1, Me.Column13, Me.Column10, Me.Column4, Me.Column3, Me.Column7, Me.Column9, Me.Column2, Me.Column12, Me.Column24})
+        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column8, Me.Column25, Me.Column5, Me.Column14, Me.Column11, Me.Column1, Me.Column13, Me.Column18, Me.Column23, Me.Column26, Me.Column19, Me.Column6, Me.Column15, Me.Column16, Me.Column17, Me.Column10, Me.Column4, Me.Column3, Me.Column7, Me.Column9, Me.Column2, Me.Column12, Me.Column24})
         Me.DataGridView2.Location = New System.Drawing.Point(114, 87)
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.Size = New System.Drawing.Size(760, 200)
