@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 
 ' Issue 20: the pictures and sounds the program opens from its own folder (pp1): the item card's blank picture in
-' Form104's New, the point of sale's sounds (new.wav when a bill starts, Buzz.wav when an unsaved one is dropped).
+' Form104's New, the point of sale's sounds (new.wav when a bill starts, Buzz.wav when an unsaved one is dropped, Cash.wav
+' when one is saved).
 <Collection("program")>
 Public Class ProgramFolderTests
     Implements IDisposable
@@ -24,6 +25,25 @@ Public Class ProgramFolderTests
         ProgramFixture.ClickMenu(program.MainForm(), item)
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
+
+    ' Cancels the print dialog a save shows (DialogForm under Mono).
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
 
     Private Shared Function Count(sql As String, value As String) As Integer
         Dim ds As New DataSet
@@ -74,9 +94,11 @@ Public Class ProgramFolderTests
     End Sub
 
     ' Invoices > Point of sale with its accounts and layout given (as the invoice options save them): its Load starts a
-    ' new bill (new.wav); a line is added by barcode and Label35 drops the unsaved bill for a new one (Buzz.wav).
+    ' new bill (new.wav); a line is added by barcode and Label35 drops the unsaved bill for a new one (Buzz.wav); the
+    ' new bill is paid and saved by Label34 (Cash.wav): its line in bill2 and the cash box's debit in the journal (daily).
+    ' bas16 (CheckBox48 "استخدام نظام الدور" of the invoice options) is read after the save: "0" as the options save it.
     <Fact>
-    Public Sub APointOfSaleBillIsStartedAndDroppedWithItsSounds()
+    Public Sub APointOfSaleBillIsStartedDroppedAndSavedWithItsSounds()
         Dim goods = AddAccount("بضاعة نقطة بيع ب19", "1629", 3)
         Dim discount = AddAccount("حسم نقطة بيع ب19", "1639", 3)
         Dim cash = AddAccount("صندوق نقطة بيع ب19", "9619", 1, True)
@@ -87,8 +109,8 @@ Public Class ProgramFolderTests
         store.TextBox5.Text = "مستودع ب19"
         store.ToolStripButton7.PerformClick()
         store.Close()
-        Dim saved = {bas652, bas548, bas162, bas163, bas183}
-        bas652 = "67" : bas548 = "1" : bas162 = cash : bas163 = goods : bas183 = discount
+        Dim saved = {bas652, bas548, bas162, bas163, bas183, bas16}
+        bas652 = "67" : bas548 = "1" : bas162 = cash : bas163 = goods : bas183 = discount : bas16 = "0"
         Try
             boxes.Texts.Clear()
             Dim f = Open(Of Form67)("ButtonItem0401")
@@ -102,8 +124,22 @@ Public Class ProgramFolderTests
             Application.DoEvents()
             Assert.Contains(boxes.Texts, Function(t) t.StartsWith("لم تقم بحفظ الفاتورة الحالية") OrElse t.StartsWith("You have not saved the current invoice"))
             Assert.True(String.IsNullOrEmpty(CStr(f.DataGridView1.Item("Column2", 0).Value)))
+            ' The new bill: the item again by barcode, the customer's payment, Label34 saves it (Cash.wav); the print
+            ' dialog that follows is cancelled.
+            f.TextBox1.Text = "6001234519028"
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TextBox1, {New KeyPressEventArgs(Chr(13))})
+            Application.DoEvents()
+            f.TextBox5.Text = f.Label13.Text
+            boxes.Texts.Clear()
+            Using New PrintDialogs
+                GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.Label34, {EventArgs.Empty})
+            End Using
+            Application.DoEvents()
+            Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+            Assert.Equal(1, Count("select * from bill2 where material = @p0", "ماء ب19  -6001234519028"))
+            Assert.Equal(1, Count("select * from daily where acount1 = @p0 and debt = 3", cash))
         Finally
-            bas652 = saved(0) : bas548 = saved(1) : bas162 = saved(2) : bas163 = saved(3) : bas183 = saved(4)
+            bas652 = saved(0) : bas548 = saved(1) : bas162 = saved(2) : bas163 = saved(3) : bas183 = saved(4) : bas16 = saved(5)
         End Try
     End Sub
 End Class
