@@ -2213,32 +2213,32 @@ Partial Class form253
         '
         'DataGridViewTextBoxColumn43
         '
-        Me.DataGridViewTextBoxColumn43.HeaderText = "تحديد"
+        Me.DataGridViewTextBoxColumn43.HeaderText = ""
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
         '
         'DataGridViewTextBoxColumn44
         '
-        Me.DataGridViewTextBoxColumn44.HeaderText = "رمز المادة"
+        Me.DataGridViewTextBoxColumn44.HeaderText = ""
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
         '
         'DataGridViewTextBoxColumn45
         '
-        Me.DataGridViewTextBoxColumn45.HeaderText = "اسم المادة"
+        Me.DataGridViewTextBoxColumn45.HeaderText = ""
         Me.DataGridViewTextBoxColumn45.Name = "DataGridViewTextBoxColumn45"
         '
         'DataGridViewTextBoxColumn46
         '
-        Me.DataGridViewTextBoxColumn46.HeaderText = "اللون"
+        Me.DataGridViewTextBoxColumn46.HeaderText = ""
         Me.DataGridViewTextBoxColumn46.Name = "DataGridViewTextBoxColumn46"
         '
         'DataGridViewTextBoxColumn47
         '
-        Me.DataGridViewTextBoxColumn47.HeaderText = "المنشأ"
+        Me.DataGridViewTextBoxColumn47.HeaderText = ""
         Me.DataGridViewTextBoxColumn47.Name = "DataGridViewTextBoxColumn47"
         '
         'Column53
         '
-        Me.Column53.HeaderText = "ملاحظات المادة"
+        Me.Column53.HeaderText = "تحديد"
         Me.Column53.Name = "Column53"
         '
         'Column54
