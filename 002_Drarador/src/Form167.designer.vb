@@ -662,7 +662,7 @@ Partial Class Form167
         '
         'Column53
         '
-        Me.Column53.HeaderText = ""
+        Me.Column53.HeaderText = "تحديد"
         Me.Column53.Name = "Column53"
         '
         'Column54
