@@ -646,32 +646,32 @@ Partial Class Form77
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "رمز المادة"
         Me.Column21.Name = "Column21"
         '
         'Column17
         '
-        Me.Column17.HeaderText = "تاريخ الصلاحية"
+        Me.Column17.HeaderText = "اسم المادة"
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = "الفرع"
+        Me.Column18.HeaderText = "الكمية"
         Me.Column18.Name = "Column18"
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "المستودع"
+        Me.Column11.HeaderText = "السعر"
         Me.Column11.Name = "Column11"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "الخصم"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column6
@@ -681,7 +681,7 @@ Partial Class Form77
         '
         'Column7
         '
-        Me.Column7.HeaderText = "السعر"
+        Me.Column7.HeaderText = "الإجمالي"
         Me.Column7.Name = "Column7"
         '
         'DataGridViewTextBoxColumn40
