@@ -556,27 +556,27 @@ Partial Class Form77
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "رمز المادة"
         Me.Column20.Name = "Column20"
         '
         'Column1
         '
-        Me.Column1.HeaderText = "رمز المادة"
+        Me.Column1.HeaderText = "اسم المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = "اسم المادة"
+        Me.Column2.HeaderText = "الكمية"
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "الكمية"
+        Me.Column3.HeaderText = "الوحدة"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = "الوحدة"
+        Me.Column4.HeaderText = "السعر"
         Me.Column4.Name = "Column4"
         '
         'Column5
@@ -586,12 +586,12 @@ Partial Class Form77
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر المعادل"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي المعادل"
         Me.Column10.Name = "Column10"
         '
         'DataGridView2
