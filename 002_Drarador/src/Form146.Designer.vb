@@ -226,7 +226,7 @@
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = ""
+        Me.DataGridViewTextBoxColumn1.HeaderText = "المستودع"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
@@ -271,7 +271,7 @@
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = "الرقم"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         Me.DataGridViewTextBoxColumn10.Name = "Column10"
         '
         'Column1
