@@ -3070,7 +3070,7 @@ Partial Class Form251
         '
         'Column29
         '
-        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
+        Me.Column29.HeaderText = "نسبة الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column55
@@ -3290,7 +3290,7 @@ Partial Class Form251
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = "سعر الوحدة العددية"
         Me.Column24.Name = "Column24"
         '
         'Column26
