@@ -269,37 +269,37 @@ Partial Class Form240
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "التاريخ"
         Me.Column8.Name = "Column8"
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "التطبيق"
         Me.Column25.Name = "Column25"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الوقت"
         Me.Column5.Name = "Column5"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "نوع الفاتورة"
         Me.Column14.Name = "Column14"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "رقم الفاتورة"
         Me.Column11.Name = "Column11"
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "الحساب"
         Me.Column1.Name = "Column1"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "البيان"
         Me.Column13.Name = "Column13"
         '
         'Column18
@@ -314,47 +314,47 @@ Partial Class Form240
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "العمولة"
         Me.Column26.Name = "Column26"
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "قيمة الضريبة"
         Me.Column19.Name = "Column19"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الإجمالي"
         Me.Column6.Name = "Column6"
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "نقدي"
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "بطاقة"
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "آجل"
         Me.Column17.Name = "Column17"
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "طريقة الدفع"
         Me.Column10.Name = "Column10"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "المستخدم"
         Me.Column4.Name = "Column4"
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "المندوب"
         Me.Column3.Name = "Column3"
         '
         'Column7
