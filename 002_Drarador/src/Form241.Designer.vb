@@ -868,7 +868,7 @@ Partial Class Form241
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column25, Me.Column2, Me.Column15, Me.Column18, Me.Column12, Me.Column13, Me.Column14, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column21, Me.Column10, Me.Column24, Me.Column11, Me.Column26, Me.Column27, Me.Column22, Me.Column23, Me.Column28, Me.Column20, Me.Column1, Me.Column3, Me.Column4})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column25, Me.Column1, Me.Column2, Me.Column15, Me.Column12, Me.Column13, Me.Column26, Me.Column27, Me.Column28, Me.Column18, Me.Column3, Me.Column14, Me.Column4, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column20, Me.Column10, Me.Column21, Me.Column22, Me.Column23, Me.Column24, Me.Column11})
         Me.DataGridView1.Location = New System.Drawing.Point(8, 599)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
@@ -931,7 +931,7 @@ Partial Class Form241
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر بعد الخصم"
         Me.Column9.Name = "Column9"
         '
         'Column21
@@ -941,7 +941,7 @@ Partial Class Form241
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column24
