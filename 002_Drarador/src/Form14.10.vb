@@ -1,4 +1,4 @@
-Imports System.Data.SqlClient
+﻿Imports System.Data.SqlClient
 Partial Public Class Form14
     Inherits System.Windows.Forms.Form
 
@@ -635,6 +635,8 @@ Partial Public Class Form14
     ''' </summary>
     Private Sub DataGrid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Enter
         Dim myRow As Integer = DataGrid1.CurrentCell.RowNumber
+        ' Mono's DataGrid adds the new row only when typing starts; on Windows it stands there when the grid is entered.
+        If myRow = BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count Then BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).AddNew()
         If myRow = 0 And DataGrid1.Item(myRow, 0).ToString = "" Then
             DataGrid1.Item(myRow, 0) = 0
             DataGrid1.Item(myRow, 1) = 0
