@@ -304,6 +304,8 @@ Partial Public Class Form101
     Private Sub DataGrid1_Enter(sender As Object, e As EventArgs) Handles DataGrid1.Enter
         Dim col_number As Integer = DataGrid1.CurrentCell.ColumnNumber
         Dim row_number As Integer = DataGrid1.CurrentCell.RowNumber
+        ' Mono's DataGrid adds the new row only when typing starts; on Windows it stands there when the grid is entered.
+        If row_number = BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count Then BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).AddNew()
         If row_number = 0 And DataGrid1.Item(row_number, 0).ToString = "" Then
             DataGrid1.Item(row_number, 0) = 0
             DataGrid1.Item(row_number, 1) = 0
