@@ -37,6 +37,43 @@ Public Class VoucherLinesTests
                     End Sub)
     End Sub
 
+    ' Vouchers > journal voucher (Form101): two lines typed in the grid (100 received on one account, 100 paid on
+    ' another, both in the base currency at 1) are saved as the voucher's lines.
+    <Fact>
+    Public Sub AJournalVoucherWithTwoLinesSavesItsLines()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2424'").Single()("acom"))
+        Dim b = CStr(Rows("select * from treetable where anumber = '2425'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        If dai_box = "" Then
+                            Dim o = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
+                            o.ComboBox2.SelectedItem = "B24Box  -2426"
+                            o.ToolStripButton2.PerformClick()
+                            o.Close()
+                        End If
+                        Dim v = CType(Opened("Form101", Sub() ProgramFixture.ClickMenu(f, "ButtonItem92")), Form101)
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "100")
+                        Edit(v.DataGrid1, 0, 2, bas42)
+                        Edit(v.DataGrid1, 0, 3, "1")
+                        Edit(v.DataGrid1, 0, 4, a)
+                        Edit(v.DataGrid1, 1, 1, "100")
+                        Edit(v.DataGrid1, 1, 2, bas42)
+                        Edit(v.DataGrid1, 1, 3, "1")
+                        Edit(v.DataGrid1, 1, 4, b)
+                        v.DataGrid1.CurrentCell = New DataGridCell(1, 5)
+                        Application.DoEvents()
+                        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.Label20, {EventArgs.Empty})
+                        v.Button8.PerformClick()
+                        Application.DoEvents()
+                        Assert.True(Rows("select * from bond4 where acount = '" & a & "' and debt = '100'").Count = 1 AndAlso
+                                    Rows("select * from bond4 where acount = '" & b & "' and credit = '100'").Count = 1,
+                                    String.Join(" | ", boxes.Texts) & " / " & String.Join(";", Rows("select * from bond4").Select(Function(r) String.Join(",", r.ItemArray))))
+                    End Sub)
+    End Sub
+
     ' The company as FormEventsBTests makes it (financial year, a store) and the accounts 2424 and 2425 added in
     ' the accounts tree (Form113), and the balance vouchers' box chosen in the voucher options (Form109).
     Private Function Company() As Form1
