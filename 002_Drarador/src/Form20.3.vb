@@ -424,6 +424,8 @@ Partial Public Class Form20
     Private Sub DataGrid1_Enter(sender As Object, e As EventArgs) Handles DataGrid1.Enter
         Dim j As Integer = DataGrid1.CurrentCell.ColumnNumber
         Dim s As Integer = DataGrid1.CurrentCell.RowNumber
+        ' Mono's DataGrid adds the new row only when typing starts; on Windows it stands there when the grid is entered.
+        If s = BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count Then BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).AddNew()
         If s = 0 And DataGrid1.Item(s, 0).ToString = "" Then
             DataGrid1.Item(s, 0) = 0
             DataGrid1.Item(s, 1) = 0

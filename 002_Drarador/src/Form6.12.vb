@@ -788,6 +788,8 @@ Partial Public Class Form6
     ''' </summary>
     Private Sub DataGrid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Enter
         Dim row As Integer = DataGrid1.CurrentCell.RowNumber
+        ' Mono's DataGrid adds the new row only when typing starts; on Windows it stands there when the grid is entered.
+        If row = BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count Then BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).AddNew()
         If row = 0 And DataGrid1.Item(row, 0).ToString = "" Then
             DataGrid1.Item(row, 0) = 0
         End If

@@ -356,6 +356,8 @@ Partial Public Class Form9
         Dim k_row, k_colum As Integer
         k_colum = DataGrid1.CurrentCell.ColumnNumber
         k_row = DataGrid1.CurrentCell.RowNumber
+        ' Mono's DataGrid adds the new row only when typing starts; on Windows it stands there when the grid is entered.
+        If k_row = BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count Then BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).AddNew()
         ' Row 0 is excluded from the seeding check at the top of CurrentCellChanged, so it gets
         ' its zeros here when the grid gains focus.
         If k_row = 0 And DataGrid1(k_row, 0).ToString = "" Then DataGrid1(k_row, 0) = 0 : DataGrid1(k_row, 1) = 0
