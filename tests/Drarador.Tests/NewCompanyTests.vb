@@ -73,4 +73,20 @@ Public Class NewCompanyTests
         End Using
         Assert.Equal("2", Value("select count(*) from bond1 where declaration like '%/ nc117 note' and bkind = 'قيد'"))
     End Sub
+    ' Form167's setup reads the quote's settings (bas338, the column settings bas257-bas290, bas336-bas374) that Process4
+    ' gives as Form72's save writes them from its untouched boxes: the quote opens with no conversion message (A4158).
+    <Fact>
+    Public Sub TheQuoteOpensWithNoConversionMessage()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem54")
+                Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(x) x.GetType().Name = "Form167")
+                Assert.DoesNotContain(boxes.Texts, Function(m) m.Contains("Conversion"))
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
 End Class
