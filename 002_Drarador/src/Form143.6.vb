@@ -90,7 +90,7 @@ Partial Public Class Form143
             redo = 0
             ' When bas653 is 1 the four labels are shown and Label15 takes bas38. Otherwise they
             ' are hidden and Label15 and Label25 read 0.
-            If bas653 = 1 Then
+            If bas653 = "1" Then
                 Label15.Visible = True
                 Label16.Visible = True
                 Label25.Visible = True

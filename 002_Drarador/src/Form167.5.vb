@@ -267,7 +267,7 @@ Partial Public Class Form167
             End If
             ' bas337 is only consulted when bas653 is 1. Otherwise Column44 and Column49 are
             ' hidden regardless of it.
-            If bas653 = 1 Then
+            If bas653 = "1" Then
                 Label25.Visible = True
                 Label32.Visible = True
                 TextBox41.Visible = True

@@ -73,11 +73,14 @@ Public Class NewCompanyTests
         End Using
         Assert.Equal("2", Value("select count(*) from bond1 where declaration like '%/ nc117 note' and bkind = 'قيد'"))
     End Sub
+
     ' Form167's setup reads the quote's settings (bas338, the column settings bas257-bas290, bas336-bas374) that Process4
-    ' gives as Form72's save writes them from its untouched boxes: the quote opens with no conversion message (A4158).
+    ' gives as Form72's save writes them from its untouched boxes: with a store, the quote opens with no conversion
+    ' message (A4158), bas653 (File options, empty) being compared with "1".
     <Fact>
     Public Sub TheQuoteOpensWithNoConversionMessage()
         Dim f = program.MainForm()
+        If Value("select count(*) from stores1") = "0" Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()
         Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
             Try
