@@ -368,12 +368,15 @@ Partial Friend Class Session
             k += 2
         End While
         If k >= t.Count Then Return
-        Dim table = New Token("q"c, t(k).Text).ToString()
+        Dim sets As New List(Of String), empties As New List(Of String)
         For Each c In Db.Execute("SELECT name, type FROM pragma_table_info(@t)", NewVars("@t", t(k).Text)).Rows
             If Not Regex.IsMatch(CStr(c(1)), "^\s*(int|bigint|smallint|tinyint|bit|float|real|money|smallmoney)\b", RegexOptions.IgnoreCase) Then Continue For
-            Dim col = New Token("q"c, CStr(c(0))).ToString()
-            Db.Execute("UPDATE " & table & " SET " & col & " = 0 WHERE typeof(" & col & ") = 'text' AND " & col & " = ''")
+            Dim col = New Token("q"c, CStr(c(0))).ToString(), empty = "(typeof(" & col & ") = 'text' AND " & col & " = '')"
+            sets.Add(col & " = CASE WHEN " & empty & " THEN 0 ELSE " & col & " END")
+            empties.Add(empty)
         Next
+        ' One statement for all of them, writing only the rows that hold such a ''.
+        If sets.Count > 0 Then Db.Execute("UPDATE " & New Token("q"c, t(k).Text).ToString() & " SET " & String.Join(", ", sets) & " WHERE " & String.Join(" OR ", empties))
     End Sub
 
     ''' <summary>ALTER TABLE t ADD c type, ... (all or none) | ALTER COLUMN c type | DROP COLUMN c.</summary>
