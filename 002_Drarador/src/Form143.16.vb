@@ -62,7 +62,7 @@ Partial Public Class Form143
                     ' When bas22 is 1, every price is divided by the rate typed in TextBox1. An
                     ' empty, non-numeric or zero rate raises an exception that the Catch reports,
                     ' and the menu keeps its old text.
-                    If bas22 = 1 Then
+                    If bas22 = "1" Then
                         pric1 = pric1 / TextBox1.Text.Trim
                         pric2 = pric2 / TextBox1.Text.Trim
                         pric3 = pric3 / TextBox1.Text.Trim
@@ -113,7 +113,7 @@ Partial Public Class Form143
                         pric5 = med + ((med * data_row12.Item("trem16")) / 100)
                         pric6 = med + ((med * data_row12.Item("trem17")) / 100)
                     End If
-                    If bas22 = 1 Then
+                    If bas22 = "1" Then
                         pric1 = pric1 / TextBox1.Text.Trim
                         pric2 = pric2 / TextBox1.Text.Trim
                         pric3 = pric3 / TextBox1.Text.Trim
@@ -163,7 +163,7 @@ Partial Public Class Form143
                         pric5 = med + ((med * data_row12.Item("trem22")) / 100)
                         pric6 = med + ((med * data_row12.Item("trem23")) / 100)
                     End If
-                    If bas22 = 1 Then
+                    If bas22 = "1" Then
                         pric1 = pric1 / TextBox1.Text.Trim
                         pric2 = pric2 / TextBox1.Text.Trim
                         pric3 = pric3 / TextBox1.Text.Trim
@@ -264,7 +264,7 @@ Partial Public Class Form143
 
                         ' Cost is divided by the same rate as the displayed prices before it is
                         ' set against the sale price.
-                        If (bas22 = 1) Then
+                        If (bas22 = "1") Then
                             neseta1 = (neseta1 / TextBox1.Text.Trim)
                         End If
 

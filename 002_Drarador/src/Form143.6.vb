@@ -74,6 +74,9 @@ Partial Public Class Form143
             mony_acounts(d_payment)
             msg2 = 2
             mony_acounts(selbox)
+            ' An account that is not made or linked closed the screen there: its setup stops, as
+            ' for a missing store above (going on reached the closed grid, A2404).
+            If IsDisposed Then Exit Sub
             lode_comb3()
             lode_comb()
             lode_comb20()
@@ -106,9 +109,9 @@ Partial Public Class Form143
             End If
             ' Each setting below is 0 to hide a column or 1 to show it at the saved width. Any
             ' other value leaves the column as designed.
-            If bas62 = 0 Then
+            If bas62 = "0" Then
                 Column1.Visible = False
-            ElseIf bas62 = 1 Then
+            ElseIf bas62 = "1" Then
                 Column1.Visible = True
                 Column1.Width = bas50
             End If
@@ -335,7 +338,7 @@ Partial Public Class Form143
                 TextBox1.Visible = False
                 Label3.Visible = False
                 Label9.Visible = False
-            ElseIf bas22 = 1 Then
+            ElseIf bas22 = "1" Then
                 ComboBox3.Visible = True
                 TextBox1.Visible = True
                 Label3.Visible = True

@@ -109,6 +109,9 @@ Partial Public Class Form176
             Call Mony_acounts(bas411)
             Call Mony_acounts(bas412)
             Call Mony_acounts(bas413)
+            ' An account that is not made or linked closed the screen there: its setup stops, as
+            ' for a missing store above (going on reached the closed grid, A2404).
+            If IsDisposed Then Exit Sub
 
 
             Call Lode_comb3()
