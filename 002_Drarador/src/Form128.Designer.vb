@@ -668,6 +668,7 @@ Partial Class Form128
         '
         'ComboBox3
         '
+        Me.ComboBox3.Items.AddRange(New Object() {"القسط الثابت", "القسط المتناقص"})
         Me.ComboBox3.Location = New System.Drawing.Point(8, 673)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
@@ -732,6 +733,7 @@ Partial Class Form128
         '
         'ComboBox6
         '
+        Me.ComboBox6.Items.AddRange(New Object() {"في الخدمة", "متوقف", "مستبعد"})
         Me.ComboBox6.Location = New System.Drawing.Point(738, 673)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)

@@ -609,6 +609,18 @@ Partial Public Class Form256
                 ComboBox19.Items.Add(data_row20("mklfa2"))
             Next
             ComboBox19.Text = ""
+            ' ComboBox2 lists the stores by name, as the invoice forms' Lode_comb2 fills it; the new
+            ' request takes the first.
+            strSQL1 = "select * from stores1 order by sdef asc"
+            data_adapter20 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
+            data_set20 = New DataSet
+            data_adapter20.Fill(data_set20)
+            kk20 = data_set20.Tables(0).Rows.Count - 1
+            ComboBox2.Items.Clear()
+            For i = "0" To kk20
+                data_row20 = data_set20.Tables(0).Rows(i)
+                ComboBox2.Items.Add(data_row20("sname"))
+            Next
 
             ' A pending number opens that request. It is then cleared so the next time this form
             ' opens, it starts from the ToolStripButton1 path instead.

@@ -490,6 +490,7 @@ Partial Class Form256
         '
         'ComboBox21
         '
+        Me.ComboBox21.Items.AddRange(New Object() {"مبيعات للمواطنين", "الصادرات", "مبيعات ضريبية الى منشأة", "مبيعات ضريبية الى فرد"})
         Me.ComboBox21.Location = New System.Drawing.Point(668, 290)
         Me.ComboBox21.Name = "ComboBox21"
         Me.ComboBox21.Size = New System.Drawing.Size(150, 21)
@@ -497,6 +498,7 @@ Partial Class Form256
         '
         'ComboBox1
         '
+        Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
         Me.ComboBox1.Location = New System.Drawing.Point(824, 290)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
