@@ -181,9 +181,9 @@ Partial Public Class Form165
                     Me.ComboBox3.Items.Add(data_row1("taa02"))
                 End If
             Next
-            ' A blank value or the show-all text leaves the picker free. Any other value is
+            ' A blank value, "1" or the show-all text leaves the picker free. Any other value is
             ' written in and the picker is locked.
-            If uc172 = "عرض الكل" Or uc172 = "" Or uc172 = "" Then
+            If uc172 = "عرض الكل" Or uc172 = "1" Or uc172 = "" Then
                 Me.ComboBox3.Text = "عرض الكل"
                 Me.ComboBox3.Enabled = True
             Else

@@ -236,9 +236,9 @@ Partial Public Class Form240
                     ComboBox3.Items.Add(data_row1("taa02"))
                 End If
             Next i
-            ' An empty uc172 or the all-entries value leaves the branch filter free. Any other
+            ' An empty uc172, "1" or the all-entries value leaves the branch filter free. Any other
             ' value forces that branch and locks the list.
-            If uc172 = "عرض الكل" Or uc172 = "" Or uc172 = "" Then
+            If uc172 = "عرض الكل" Or uc172 = "1" Or uc172 = "" Then
                 ComboBox3.Text = "عرض الكل"
                 ComboBox3.Enabled = True
             Else
