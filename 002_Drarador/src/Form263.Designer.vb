@@ -3665,6 +3665,7 @@ Partial Class Form263
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 221
+        Me.TextBox1.Text = "1"
         '
         'Label9
         '

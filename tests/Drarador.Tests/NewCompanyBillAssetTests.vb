@@ -1,0 +1,112 @@
+Imports System.Data.SqlClient
+
+' Issue 19, on the company made through File > New database: the payment order (Form256) starts a new request and
+' saves its line, the asset card (Form128) starts a new card and asks to save it, the total sales journal (Form165)
+' leaves the first user's branch free, and a new sales invoice (Form263) has its rate.
+<Collection("program")>
+Public Class NewCompanyBillAssetTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    Private Shared Function Rows(sql As String) As DataRowCollection
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows
+    End Function
+
+    Private Shared Sub AStore()
+        If Rows("select * from stores1").Count = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+    End Sub
+
+    ' Vouchers > Payment orders: the new request takes the second entry of ComboBox21 and ComboBox1 and the first store
+    ' of ComboBox2; a line typed in the grid is saved under the payee.
+    <Fact>
+    Public Sub APaymentOrderSavesItsLine()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0307")
+                Assert.Empty(boxes.Texts)
+                Dim p = Application.OpenForms.OfType(Of Form256)().Single()
+                p.TextBox1.Text = "b19g payee"
+                p.DataGridView1.Rows(0).Cells("Column1").Value = "b19g stationery"
+                p.DataGridView1.Rows(0).Cells("Column2").Value = "2"
+                p.DataGridView1.Rows(0).Cells("Column3").Value = "50"
+                p.ToolStripButton2.PerformClick()
+                Application.DoEvents()
+                Assert.Contains("تم اضافة اذن الصرف بنجاح", boxes.Texts)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+        Dim r = Rows("select * from drarador50 where taa03 = 'b19g payee'")
+        Assert.Equal(1, r.Count)
+        Assert.Equal("b19g stationery", CStr(r(0)("taa10")))
+    End Sub
+
+    ' Modules > Fixed assets > Asset card: the new card takes the first entry of ComboBox6 and ComboBox3, and saving an
+    ' asset number asks for the confirmation.
+    <Fact>
+    Public Sub TheAssetCardStartsANewCardAndAsksToSaveIt()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0802")
+                Assert.Empty(boxes.Texts)
+                Dim c = Application.OpenForms.OfType(Of Form128)().Single()
+                c.TextBox82.Text = "b19g-A1"
+                c.ToolStripButton2.PerformClick()
+                Application.DoEvents()
+                Assert.Equal({"هل تريد حفظ بطاقة تعرف الاصل بالتأكيد"}, boxes.Texts)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' Stores > Total sales journal: the first user's branch (uc172 "1", the upgrade step's "all branches") leaves the
+    ' branch box free on "show all".
+    <Fact>
+    Public Sub TheTotalSalesJournalLeavesTheFirstUsersBranchFree()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem55")
+                Dim j = Application.OpenForms.OfType(Of Form165)().Single()
+                Assert.True(j.ComboBox3.Enabled)
+                Assert.Equal("عرض الكل", j.ComboBox3.Text)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' Invoices > Sales invoice with no currency chosen (File options' base currency bas42 and the invoice options'
+    ' currency bas61 empty): the new invoice's currency is the base one and its rate 1, which the line prices divide by.
+    <Fact>
+    Public Sub ANewSalesInvoiceWithNoCurrencyChosenHasTheRateOne()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim was = {bas42, bas61}
+        bas42 = "" : bas61 = ""
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0402")
+                Dim inv = Application.OpenForms.OfType(Of Form263)().Last()
+                Assert.Equal("", inv.ComboBox3.Text)
+                Assert.Equal("1", inv.TextBox1.Text)
+            Finally
+                bas42 = was(0) : bas61 = was(1)
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+End Class
