@@ -631,8 +631,8 @@ Partial Public Class Form90
         myGridCol1.NullText = ""
         myGridCol1.Width = 105
 
-        ' Once a table style is applied, only the three columns added here are displayed, in this
-        ' order. The grid is 105 + 215 + 340 = 660 pixels wide plus the 25-pixel row header.
+        ' Once a table style is applied, only the four columns added here are displayed, in this
+        ' order. The grid is 105 + 215 + 100 + 240 = 660 pixels wide plus the 25-pixel row header.
         myGridTable.GridColumnStyles.Add(myGridCol1)
 
         ' Create a DataGridTextBoxColumn for the account.
@@ -645,6 +645,16 @@ Partial Public Class Form90
         myGridCol2.Width = 215
 
         myGridTable.GridColumnStyles.Add(myGridCol2)
+        ' Create a DataGridTextBoxColumn for the card number (column 2, saved in bon2).
+
+        Dim myGridCol4 As New DataGridTextBoxColumn
+
+        myGridCol4.MappingName = "bon2"
+        myGridCol4.HeaderText = "رقم البطاقة"
+        myGridCol4.NullText = ""
+        myGridCol4.Width = 100
+
+        myGridTable.GridColumnStyles.Add(myGridCol4)
         ' Create a DataGridTextBoxColumn for the declaration.
 
         Dim myGridCol3 As New DataGridTextBoxColumn
@@ -652,7 +662,7 @@ Partial Public Class Form90
         myGridCol3.MappingName = "declaration"
         myGridCol3.HeaderText = "البيان"
         myGridCol3.NullText = ""
-        myGridCol3.Width = 340
+        myGridCol3.Width = 240
 
         myGridTable.GridColumnStyles.Add(myGridCol3)
         DataGrid1.TableStyles.Add(myGridTable)

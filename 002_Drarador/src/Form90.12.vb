@@ -354,7 +354,7 @@ Partial Public Class Form90
                 End If
 
                 If goti11 = 1 Then
-                    gg13a1.DrawString(DataGrid1.Item(0, 2), ozir11, Brushes.Black, New System.Drawing.RectangleF(ni11, shnam911, raja11, omri11), khatir11)
+                    gg13a1.DrawString(DataGrid1.Item(0, 3), ozir11, Brushes.Black, New System.Drawing.RectangleF(ni11, shnam911, raja11, omri11), khatir11)
                 End If
 
 

@@ -110,7 +110,8 @@ Partial Public Class Form90
         Button17.Select()
     End Sub
     Public Sub delet_record(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String)
-
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
         Dim str_update As String = "delete from " & table_name & " where " & t1 & " = @t2 and bkind = @t3"
         Dim cmd As SqlCommand = New SqlCommand(str_update, oCmd.Connection)
         cmd.Parameters.AddWithValue("@t2", If(t2, ""))

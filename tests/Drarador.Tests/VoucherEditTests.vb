@@ -1,0 +1,119 @@
+Imports System.Data.SqlClient
+
+' Issue 24 item 9: vouchers with lines saved and edited from their screens as a user does.
+<Collection("program")>
+Public Class VoucherEditTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Instalments > instalment receipt (Form90): a line of 150 on a customer account that has an instalment card
+    ' (made in Form89) takes the card's number and, saved with the confirmation's Yes, is kept with it.
+    <Fact>
+    Public Sub AnInstalmentReceiptWithALineSavesItsCard()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2437'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        If Rows("select * from drarador004 where taa02 = '" & a & "'").Count = 0 Then
+                            Dim card = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                            card.TextBox4.Text = a : card.TextBox14.Text = "1200"
+                            card.ToolStripButton2.PerformClick()
+                            card.Close()
+                        End If
+                        Dim number = CStr(Val(Rows("select * from drarador004 where taa02 = '" & a & "'").Single()("taa01")))
+                        Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "150")
+                        Edit(v.DataGrid1, 0, 1, a)
+                        v.DataGrid1.CurrentCell = New DataGridCell(0, 2)
+                        Application.DoEvents()
+                        Click(v.Label21)
+                        Click(v.Label51)
+                        Assert.True(Rows("select * from drarador005 where acount = '" & a & "' and credit = '150' and bon2 = '" & number & "'").Count = 1,
+                                    String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' The company as FormEventsBTests makes it (financial year, a store), the accounts 2437 and 2438 added in the
+    ' accounts tree (Form113), and a box chosen in the voucher options (Form109) for the vouchers that have none.
+    Private Function Company() As Form1
+        Dim f = program.MainForm()
+        If Rows("select * from stores1").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim options = CType(Opened("Form10", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1301")), Form10)
+                            options.DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                            options.ToolStripButton2.PerformClick()
+                        End Sub)
+            Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+        End If
+        For Each n In {"2437", "2438", "2439"}
+            If Rows("select * from treetable where anumber = '" & n & "'").Count = 0 Then
+                WithScreens(Sub(boxes)
+                                Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                t.ToolStripButton1.PerformClick()
+                                t.TextBox1.Text = n : t.TextBox2.Text = "B24F " & n : t.ComboBox1.Text = "ميزانية"
+                                If n = "2439" Then t.RadioButton8.Checked = True
+                                t.ToolStripButton2.PerformClick()
+                            End Sub)
+            End If
+        Next
+        If get_box = "" OrElse bal_box = "" OrElse dai_box = "" Then
+            WithScreens(Sub(boxes)
+                            Dim o = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
+                            If get_box = "" Then o.ComboBox5.SelectedItem = "B24F 2439  -2439"
+                            If bal_box = "" Then o.ComboBox3.SelectedItem = "B24F 2439  -2439"
+                            If dai_box = "" Then o.ComboBox2.SelectedItem = "B24F 2439  -2439"
+                            o.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Return f
+    End Function
+
+    ''' <summary>Types the text into the grid's cell through its edit box, as a user does.</summary>
+    Private Shared Sub Edit(g As DataGrid, row As Integer, col As Integer, text As String)
+        g.CurrentCell = New DataGridCell(row, col)
+        Application.DoEvents()
+        Dim box = CType(g.TableStyles(0).GridColumnStyles(col), DataGridTextBoxColumn).TextBox
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(box, {New KeyPressEventArgs(text(0))})
+        box.Text = text
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a label that serves as a button, as a user does.</summary>
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
