@@ -1455,7 +1455,7 @@ Partial Class Form167
         '
         'Column29
         '
-        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
+        Me.Column29.HeaderText = "نسبة الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column43
@@ -1510,7 +1510,7 @@ Partial Class Form167
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = "سعر الوحدة العددية"
         Me.Column24.Name = "Column24"
         '
         'Column26

@@ -778,7 +778,7 @@ Partial Class form253
         '
         'Column29
         '
-        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
+        Me.Column29.HeaderText = "نسبة الضريبة"
         Me.Column29.Name = "Column29"
         '
         'Column55
@@ -878,7 +878,7 @@ Partial Class form253
         '
         'Column24
         '
-        Me.Column24.HeaderText = "البطاقة"
+        Me.Column24.HeaderText = "سعر الوحدة العددية"
         Me.Column24.Name = "Column24"
         '
         'Column17
