@@ -572,7 +572,7 @@ Partial Class Form56
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox14.TabIndex = 28
-        Me.GroupBox14.Text = ""
+        Me.GroupBox14.Text = "بحث عن مادة منتجة"
         Me.GroupBox14.Visible = False
         '
         'TextBox11
@@ -650,7 +650,7 @@ Partial Class Form56
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 36
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "السعر نسبة من التكلفة"
         '
         'GroupBox8
         '
@@ -660,7 +660,7 @@ Partial Class Form56
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox8.TabIndex = 37
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "بحث عن مادة أولية"
         Me.GroupBox8.Visible = False
         '
         'TextBox10
@@ -954,7 +954,7 @@ Partial Class Form56
         Me.GroupBox15.Name = "GroupBox15"
         Me.GroupBox15.Size = New System.Drawing.Size(342, 149)
         Me.GroupBox15.TabIndex = 72
-        Me.GroupBox15.Text = ""
+        Me.GroupBox15.Text = "بحث عن حساب"
         Me.GroupBox15.Visible = False
         '
         'ListBox10
@@ -1034,7 +1034,7 @@ Partial Class Form56
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox4.TabIndex = 79
-        Me.GroupBox4.Text = ""
+        Me.GroupBox4.Text = "تأكيد"
         Me.GroupBox4.Visible = False
         '
         'Label71
@@ -1051,7 +1051,7 @@ Partial Class Form56
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 80
-        Me.Label69.Text = ""
+        Me.Label69.Text = "إلغاء"
         '
         'Label70
         '
@@ -1093,7 +1093,7 @@ Partial Class Form56
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox5.TabIndex = 85
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label79
@@ -1192,7 +1192,7 @@ Partial Class Form56
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(216, 149)
         Me.GroupBox9.TabIndex = 93
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "بحث عن حساب"
         Me.GroupBox9.Visible = False
         '
         'TextBox8
@@ -1298,7 +1298,7 @@ Partial Class Form56
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox10.TabIndex = 104
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تأكيد"
         Me.GroupBox10.Visible = False
         '
         'Label97
@@ -1331,7 +1331,7 @@ Partial Class Form56
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 106
-        Me.Label96.Text = ""
+        Me.Label96.Text = "إلغاء"
         '
         'Label98
         '
@@ -1347,7 +1347,7 @@ Partial Class Form56
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 108
-        Me.Button8.Text = ""
+        Me.Button8.Text = "إلغاء"
         '
         'ListBox5
         '
@@ -1486,7 +1486,7 @@ Partial Class Form56
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 126
-        Me.Label32.Text = ""
+        Me.Label32.Text = "جديد"
         '
         'Label33
         '
@@ -1494,7 +1494,7 @@ Partial Class Form56
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 127
-        Me.Label33.Text = ""
+        Me.Label33.Text = "إغلاق"
         '
         'Label53
         '
@@ -1510,7 +1510,7 @@ Partial Class Form56
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 129
-        Me.Label50.Text = ""
+        Me.Label50.Text = "المجموعة"
         '
         'Label51
         '
@@ -1518,7 +1518,7 @@ Partial Class Form56
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 130
-        Me.Label51.Text = ""
+        Me.Label51.Text = "بيانات النموذج"
         '
         'Label52
         '
@@ -1534,7 +1534,7 @@ Partial Class Form56
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 132
-        Me.Label47.Text = ""
+        Me.Label47.Text = "أوامر التصنيع"
         '
         'Label49
         '
@@ -1583,7 +1583,7 @@ Partial Class Form56
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 138
-        Me.Label5.Text = ""
+        Me.Label5.Text = "المجموعة الرئيسية"
         '
         'TextBox3
         '
@@ -1744,7 +1744,7 @@ Partial Class Form56
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 159
-        Me.Label14.Text = ""
+        Me.Label14.Text = "المجموعة الرئيسية"
         '
         'Label135
         '
@@ -1790,7 +1790,7 @@ Partial Class Form56
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 165
-        Me.Label25.Text = ""
+        Me.Label25.Text = "المستوى الرابع"
         '
         'Label24
         '
@@ -1798,7 +1798,7 @@ Partial Class Form56
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 166
-        Me.Label24.Text = ""
+        Me.Label24.Text = "المستوى الثالث"
         '
         'Label15
         '
@@ -1806,7 +1806,7 @@ Partial Class Form56
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 167
-        Me.Label15.Text = ""
+        Me.Label15.Text = "المستوى الأول"
         '
         'Label26
         '
@@ -1814,7 +1814,7 @@ Partial Class Form56
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 168
-        Me.Label26.Text = ""
+        Me.Label26.Text = "توسيع / طي الكل"
         '
         'Label61
         '
@@ -1822,7 +1822,7 @@ Partial Class Form56
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 169
-        Me.Label61.Text = ""
+        Me.Label61.Text = "المستوى الثاني"
         '
         'Label28
         '
@@ -2108,7 +2108,7 @@ Partial Class Form56
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 205
-        Me.Label64.Text = ""
+        Me.Label64.Text = "الأخير"
         '
         'Label65
         '
@@ -2116,7 +2116,7 @@ Partial Class Form56
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 206
-        Me.Label65.Text = ""
+        Me.Label65.Text = "التالي"
         '
         'Label66
         '
@@ -2124,7 +2124,7 @@ Partial Class Form56
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 207
-        Me.Label66.Text = ""
+        Me.Label66.Text = "السابق"
         '
         'Label67
         '
@@ -2132,7 +2132,7 @@ Partial Class Form56
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 208
-        Me.Label67.Text = ""
+        Me.Label67.Text = "الأول"
         '
         'RadioButton1
         '
@@ -2140,7 +2140,7 @@ Partial Class Form56
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 209
-        Me.RadioButton1.Text = ""
+        Me.RadioButton1.Text = "تصنيع الآن"
         '
         'RadioButton2
         '
@@ -2148,7 +2148,7 @@ Partial Class Form56
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 210
-        Me.RadioButton2.Text = ""
+        Me.RadioButton2.Text = "أمر تحت التصنيع"
         '
         'MainMenu1
         '
@@ -2167,17 +2167,17 @@ Partial Class Form56
         'MenuItem4
         '
         Me.MenuItem4.Index = 2
-        Me.MenuItem4.Text = ""
+        Me.MenuItem4.Text = "تعديل"
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 3
-        Me.MenuItem5.Text = ""
+        Me.MenuItem5.Text = "جديد"
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 4
-        Me.MenuItem6.Text = ""
+        Me.MenuItem6.Text = "إغلاق"
         '
         'MenuItem1
         '
