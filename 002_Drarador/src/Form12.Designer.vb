@@ -516,7 +516,7 @@ Partial Class Form12
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(216, 123)
         Me.GroupBox14.TabIndex = 5
-        Me.GroupBox14.Text = ""
+        Me.GroupBox14.Text = "الوحدات والمستودعات"
         Me.GroupBox14.Visible = False
         '
         'ListBox12
@@ -630,7 +630,7 @@ Partial Class Form12
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
         Me.Label115.TabIndex = 19
-        Me.Label115.Text = ""
+        Me.Label115.Text = "لا توجد فاتورة بهذا الرقم"
         '
         'Label116
         '
@@ -638,7 +638,7 @@ Partial Class Form12
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
         Me.Label116.TabIndex = 20
-        Me.Label116.Text = ""
+        Me.Label116.Text = "لا تملك صلاحية عرض هذه الفاتورة"
         '
         'Label71
         '
@@ -692,7 +692,7 @@ Partial Class Form12
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox9.TabIndex = 27
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -733,7 +733,7 @@ Partial Class Form12
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 31
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
         '
         'Label25
@@ -861,7 +861,7 @@ Partial Class Form12
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 47
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "حساب غير موجود"
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -919,7 +919,7 @@ Partial Class Form12
         Me.GroupBox13.Name = "GroupBox13"
         Me.GroupBox13.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox13.TabIndex = 54
-        Me.GroupBox13.Text = ""
+        Me.GroupBox13.Text = "حساب جديد"
         Me.GroupBox13.Visible = False
         '
         'TextBox14
@@ -1029,7 +1029,7 @@ Partial Class Form12
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 67
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -1478,12 +1478,12 @@ Partial Class Form12
         'MenuItem2
         '
         Me.MenuItem2.Index = 1
-        Me.MenuItem2.Text = ""
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 2
-        Me.MenuItem4.Text = ""
+        Me.MenuItem4.Text = "تعديل"
         '
         'MenuItem5
         '
@@ -1503,12 +1503,12 @@ Partial Class Form12
         'MenuItem7
         '
         Me.MenuItem7.Index = 6
-        Me.MenuItem7.Text = ""
+        Me.MenuItem7.Text = "إضافة"
         '
         'MenuItem37
         '
         Me.MenuItem37.Index = 7
-        Me.MenuItem37.Text = ""
+        Me.MenuItem37.Text = "إعادة حفظ جميع الفواتير"
         '
         'Label44
         '
@@ -1687,7 +1687,7 @@ Partial Class Form12
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox2.TabIndex = 145
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "تأكيد الحذف"
         Me.GroupBox2.Visible = False
         '
         'Label40
@@ -1749,7 +1749,7 @@ Partial Class Form12
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(216, 277)
         Me.GroupBox3.TabIndex = 152
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن مادة"
         Me.GroupBox3.Visible = False
         '
         'ComboBox6
@@ -1892,7 +1892,7 @@ Partial Class Form12
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox5.TabIndex = 165
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label53
@@ -1935,7 +1935,7 @@ Partial Class Form12
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(242, 54)
         Me.GroupBox6.TabIndex = 168
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label55
@@ -1995,7 +1995,7 @@ Partial Class Form12
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(262, 80)
         Me.GroupBox7.TabIndex = 173
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label64
