@@ -270,7 +270,7 @@ Partial Class Form3
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 1
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -320,7 +320,7 @@ Partial Class Form3
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox12.TabIndex = 7
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "السند غير متوازن"
         Me.GroupBox12.Visible = False
         '
         'Label75
@@ -423,7 +423,7 @@ Partial Class Form3
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 19
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label58
@@ -463,7 +463,7 @@ Partial Class Form3
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 24
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label61
@@ -823,7 +823,7 @@ Partial Class Form3
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 69
-        Me.Label13.Text = ""
+        Me.Label13.Text = "السابق"
         '
         'Label14
         '
@@ -839,7 +839,7 @@ Partial Class Form3
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 71
-        Me.Label15.Text = "السابق"
+        Me.Label15.Text = "الأول"
         '
         'Label16
         '
@@ -901,7 +901,7 @@ Partial Class Form3
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 79
-        Me.Label24.Text = ""
+        Me.Label24.Text = "حذف"
         '
         'Label20
         '
@@ -926,7 +926,7 @@ Partial Class Form3
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 82
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -960,7 +960,7 @@ Partial Class Form3
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox2.TabIndex = 85
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'TextBox6
@@ -1071,7 +1071,7 @@ Partial Class Form3
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 98
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1119,7 +1119,7 @@ Partial Class Form3
         'MenuItem8
         '
         Me.MenuItem8.Index = 0
-        Me.MenuItem8.Text = ""
+        Me.MenuItem8.Text = "إكمال الرصيد"
         '
         'MenuItem9
         '
@@ -1139,12 +1139,12 @@ Partial Class Form3
         'MenuItem2
         '
         Me.MenuItem2.Index = 4
-        Me.MenuItem2.Text = ""
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 5
-        Me.MenuItem4.Text = ""
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'MenuItem5
         '
@@ -1159,7 +1159,7 @@ Partial Class Form3
         'MenuItem3
         '
         Me.MenuItem3.Index = 8
-        Me.MenuItem3.Text = ""
+        Me.MenuItem3.Text = "إضافة حساب"
         '
         'MenuItem7
         '
@@ -1212,7 +1212,7 @@ Partial Class Form3
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 106
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label2
@@ -1281,7 +1281,7 @@ Partial Class Form3
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 114
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label45
@@ -1322,7 +1322,7 @@ Partial Class Form3
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 119
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label49
@@ -1363,7 +1363,7 @@ Partial Class Form3
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 124
-        Me.Label53.Text = ""
+        Me.Label53.Text = "متابعة دون حفظ"
         '
         'GroupBox8
         '
@@ -1371,7 +1371,7 @@ Partial Class Form3
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 125
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "تأكيد إضافة الحساب"
         Me.GroupBox8.Visible = False
         '
         'Label54
@@ -1435,7 +1435,7 @@ Partial Class Form3
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 133
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
