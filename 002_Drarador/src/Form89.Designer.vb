@@ -1428,7 +1428,7 @@ Partial Class Form89
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Size = New System.Drawing.Size(0, 0)
         Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = ""
+        Me.TabPage1.Text = "بيانات البطاقة"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'TabPage4
@@ -1438,7 +1438,7 @@ Partial Class Form89
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage4.Size = New System.Drawing.Size(0, 0)
         Me.TabPage4.TabIndex = 1
-        Me.TabPage4.Text = ""
+        Me.TabPage4.Text = "جدول الأقساط"
         Me.TabPage4.UseVisualStyleBackColor = True
         '
         'ToolStrip1
@@ -1477,7 +1477,7 @@ Partial Class Form89
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "بطاقة جديدة"
         '
         'ToolStrip2
         '
