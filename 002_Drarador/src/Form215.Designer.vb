@@ -242,22 +242,22 @@ Partial Class Form215
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = ""
+        Me.DataGridViewTextBoxColumn1.HeaderText = "الإجمالي مع الضريبة"
         Me.DataGridViewTextBoxColumn1.Name = "Column15"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = ""
+        Me.DataGridViewTextBoxColumn2.HeaderText = "الرقم"
         Me.DataGridViewTextBoxColumn2.Name = "Column2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = ""
+        Me.DataGridViewTextBoxColumn3.HeaderText = "النوع"
         Me.DataGridViewTextBoxColumn3.Name = "Column3"
         '
         'DataGridViewTextBoxColumn4
         '
-        Me.DataGridViewTextBoxColumn4.HeaderText = ""
+        Me.DataGridViewTextBoxColumn4.HeaderText = "الحساب"
         Me.DataGridViewTextBoxColumn4.Name = "Column4"
         '
         'DataGridViewTextBoxColumn5
@@ -267,37 +267,37 @@ Partial Class Form215
         '
         'DataGridViewTextBoxColumn6
         '
-        Me.DataGridViewTextBoxColumn6.HeaderText = ""
+        Me.DataGridViewTextBoxColumn6.HeaderText = "مشتريات بنسبة اساسية"
         Me.DataGridViewTextBoxColumn6.Name = "Column6"
         '
         'DataGridViewTextBoxColumn7
         '
-        Me.DataGridViewTextBoxColumn7.HeaderText = ""
+        Me.DataGridViewTextBoxColumn7.HeaderText = "رقم المرجع"
         Me.DataGridViewTextBoxColumn7.Name = "Column7"
         '
         'DataGridViewTextBoxColumn8
         '
-        Me.DataGridViewTextBoxColumn8.HeaderText = ""
+        Me.DataGridViewTextBoxColumn8.HeaderText = "مشتريات بنسبة معفاة"
         Me.DataGridViewTextBoxColumn8.Name = "Column8"
         '
         'DataGridViewTextBoxColumn9
         '
-        Me.DataGridViewTextBoxColumn9.HeaderText = ""
+        Me.DataGridViewTextBoxColumn9.HeaderText = "استيرادات بنسبة اساسية"
         Me.DataGridViewTextBoxColumn9.Name = "Column9"
         '
         'DataGridViewTextBoxColumn10
         '
-        Me.DataGridViewTextBoxColumn10.HeaderText = ""
+        Me.DataGridViewTextBoxColumn10.HeaderText = "مشتريات بنسبة صفرية"
         Me.DataGridViewTextBoxColumn10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn11
         '
-        Me.DataGridViewTextBoxColumn11.HeaderText = ""
+        Me.DataGridViewTextBoxColumn11.HeaderText = "الضريبة"
         Me.DataGridViewTextBoxColumn11.Name = "Column11"
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = ""
+        Me.DataGridViewTextBoxColumn12.HeaderText = "مصدر الفاتورة"
         Me.DataGridViewTextBoxColumn12.Name = "Column12"
         '
         'DataGridViewTextBoxColumn13
@@ -307,17 +307,17 @@ Partial Class Form215
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = ""
+        Me.DataGridViewTextBoxColumn14.HeaderText = "استيرادات باحتساب عكسي"
         Me.DataGridViewTextBoxColumn14.Name = "Column14"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "المستودع"
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "مركز الكلفة"
         Me.Column18.Name = "Column18"
         '
         'Column5
@@ -332,7 +332,7 @@ Partial Class Form215
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "مطابقة الضريبة"
         Me.Column16.Name = "Column16"
         '
         'Button4
@@ -682,7 +682,7 @@ Partial Class Form215
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 47
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "إظهار المستودع"
         '
         'CheckBox3
         '
@@ -690,7 +690,7 @@ Partial Class Form215
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 48
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "إظهار مركز الكلفة"
         '
         'CheckBox4
         '
@@ -698,7 +698,7 @@ Partial Class Form215
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox4.TabIndex = 49
-        Me.CheckBox4.Text = ""
+        Me.CheckBox4.Text = "إظهار البيان"
         '
         'Label48
         '
@@ -802,7 +802,7 @@ Partial Class Form215
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 62
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "مطابقة الضريبة"
         '
         'Label57
         '
