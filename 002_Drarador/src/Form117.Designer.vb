@@ -184,7 +184,7 @@ Partial Class Form117
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "رقم المعاملة"
         '
         'ToolStripButton6
         '
@@ -214,7 +214,7 @@ Partial Class Form117
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = ""
+        Me.ToolStripLabel3.Text = "المستخدم"
         '
         'ToolStripLabel4
         '
@@ -549,17 +549,17 @@ Partial Class Form117
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.HeaderText = ""
+        Me.DataGridViewTextBoxColumn1.HeaderText = "المبلغ"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         '
         'DataGridViewTextBoxColumn2
         '
-        Me.DataGridViewTextBoxColumn2.HeaderText = ""
+        Me.DataGridViewTextBoxColumn2.HeaderText = "الحساب"
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         '
         'DataGridViewTextBoxColumn3
         '
-        Me.DataGridViewTextBoxColumn3.HeaderText = ""
+        Me.DataGridViewTextBoxColumn3.HeaderText = "البيان"
         Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
         '
         'DataGridViewTextBoxColumn4
