@@ -243,7 +243,7 @@ Partial Class Form227
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "الفرع"
         Me.Column12.Name = "Column12"
         '
         'Column3
@@ -253,17 +253,17 @@ Partial Class Form227
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "الرقم"
         Me.Column2.Name = "Column2"
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "رقم المرجع"
         Me.Column7.Name = "Column7"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "الحساب"
         Me.Column4.Name = "Column4"
         '
         'Column5
@@ -278,47 +278,47 @@ Partial Class Form227
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "مبيعات بنسبة اساسية"
         Me.Column6.Name = "Column6"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "مبيعات للمواطنين"
         Me.Column9.Name = "Column9"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "مبيعات بنسبة صفرية"
         Me.Column14.Name = "Column14"
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "الصادرات"
         Me.Column10.Name = "Column10"
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "مبيعات معفاة"
         Me.Column8.Name = "Column8"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "قيمة الضريبة"
         Me.Column11.Name = "Column11"
         '
         'Column16
         '
-        Me.Column16.HeaderText = ""
+        Me.Column16.HeaderText = "مطابقة الضريبة"
         Me.Column16.Name = "Column16"
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "مطابقة حساب الضريبة"
         Me.Column17.Name = "Column17"
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "الإجمالي مع الضريبة"
         Me.Column18.Name = "Column18"
         '
         'PictureBox1
@@ -453,7 +453,7 @@ Partial Class Form227
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 31
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "مع مرتجع المبيعات"
         '
         'ProgressBar1
         '
@@ -468,7 +468,7 @@ Partial Class Form227
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 33
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "مطابقة الضريبة"
         '
         'CheckBox2
         '
@@ -476,7 +476,7 @@ Partial Class Form227
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 34
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "مطابقة حساب الضريبة"
         '
         'Label30
         '
