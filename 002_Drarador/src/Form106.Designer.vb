@@ -135,42 +135,42 @@ Partial Class Form106
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "التاريخ"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "النوع"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "الرقم"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "الكمية"
         Me.Column13.Name = "Column13"
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "الوحدة"
         Me.Column3.Name = "Column3"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "السعر"
         Me.Column14.Name = "Column14"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "الوارد"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "المطلوب"
         Me.Column5.Name = "Column5"
         '
         'Column6
@@ -180,22 +180,22 @@ Partial Class Form106
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "مجموع الوارد"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "مجموع المطلوب"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "العجز"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "المستودع"
         Me.Column10.Name = "Column10"
         '
         'ComboBox2
@@ -298,12 +298,12 @@ Partial Class Form106
         '
         'DataGridViewTextBoxColumn14
         '
-        Me.DataGridViewTextBoxColumn14.HeaderText = ""
+        Me.DataGridViewTextBoxColumn14.HeaderText = "رمز المادة"
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
         '
         'DataGridViewTextBoxColumn15
         '
-        Me.DataGridViewTextBoxColumn15.HeaderText = ""
+        Me.DataGridViewTextBoxColumn15.HeaderText = "اسم المادة"
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
         '
         'DataGridViewTextBoxColumn16
@@ -313,32 +313,32 @@ Partial Class Form106
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = ""
+        Me.DataGridViewTextBoxColumn20.HeaderText = "الرصيد مع الوارد"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "الصادر"
         Me.Column15.Name = "Column15"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = ""
+        Me.DataGridViewTextBoxColumn21.HeaderText = "الكمية المطلوبة"
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = ""
+        Me.DataGridViewTextBoxColumn22.HeaderText = "الوحدة"
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = ""
+        Me.DataGridViewTextBoxColumn25.HeaderText = "العجز"
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = ""
+        Me.DataGridViewTextBoxColumn26.HeaderText = "المستودع"
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'Column11
@@ -372,7 +372,7 @@ Partial Class Form106
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 19
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إظهار المواد الناقصة فقط"
         '
         'CheckBox2
         '
@@ -380,7 +380,7 @@ Partial Class Form106
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 20
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "مع الرصيد السابق"
         '
         'Label10
         '
