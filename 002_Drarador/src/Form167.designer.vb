@@ -862,7 +862,7 @@ Partial Class Form167
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة الجدول"
         '
         'ToolStripButton1
         '
@@ -1385,7 +1385,7 @@ Partial Class Form167
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "ملاحظات المادة"
         Me.Column25.Name = "Column25"
         '
         'Column12
@@ -1405,17 +1405,17 @@ Partial Class Form167
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "العدد"
         Me.Column57.Name = "Column57"
         '
         'Column3
@@ -1425,7 +1425,7 @@ Partial Class Form167
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الكمية المجانية"
         Me.Column14.Name = "Column14"
         '
         'Column4
@@ -1435,7 +1435,7 @@ Partial Class Form167
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column7
@@ -1460,7 +1460,7 @@ Partial Class Form167
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "قيمة الضريبة"
         Me.Column43.Name = "Column43"
         '
         'Column10
@@ -1475,7 +1475,7 @@ Partial Class Form167
         '
         'Column49
         '
-        Me.Column49.HeaderText = ""
+        Me.Column49.HeaderText = "الإجمالي بعد الضريبة"
         Me.Column49.Name = "Column49"
         '
         'Column55
@@ -1495,17 +1495,17 @@ Partial Class Form167
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية الفرعية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة الفرعية"
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "الوحدة الفرعية"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -1515,7 +1515,7 @@ Partial Class Form167
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column27
@@ -1796,7 +1796,7 @@ Partial Class Form167
         'ToolStripMenuItem30
         '
         Me.ToolStripMenuItem30.Name = "ToolStripMenuItem30"
-        Me.ToolStripMenuItem30.Text = ""
+        Me.ToolStripMenuItem30.Text = "بحث عن مادة"
         '
         'Panel3
         '
@@ -1844,7 +1844,7 @@ Partial Class Form167
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 75
-        Me.Label32.Text = ""
+        Me.Label32.Text = "الضريبة"
         '
         'Panel4
         '
@@ -1866,12 +1866,12 @@ Partial Class Form167
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = ""
+        Me.ColumnHeader1.Text = "فئة السعر"
         Me.ColumnHeader1.Width = 100
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = ""
+        Me.ColumnHeader2.Text = "السعر"
         Me.ColumnHeader2.Width = 100
         '
         'PictureBox2
@@ -1940,7 +1940,7 @@ Partial Class Form167
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 86
-        Me.Label94.Text = ""
+        Me.Label94.Text = "الرقم الضريبي للمشتري"
         '
         'Label106
         '
@@ -1948,7 +1948,7 @@ Partial Class Form167
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 87
-        Me.Label106.Text = ""
+        Me.Label106.Text = "الإجمالي مع الضريبة"
         '
         'Label26
         '
@@ -2357,7 +2357,7 @@ Partial Class Form167
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -2365,7 +2365,7 @@ Partial Class Form167
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "يبدأ بـ"
         '
         'RadioButton9
         '
@@ -2373,7 +2373,7 @@ Partial Class Form167
         Me.RadioButton9.Name = "RadioButton9"
         Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton9.TabIndex = 2
-        Me.RadioButton9.Text = ""
+        Me.RadioButton9.Text = "يحتوي على"
         '
         'PrintDocument1
         '
