@@ -1565,7 +1565,7 @@ Partial Class Form87
         Me.RadioButton42.Name = "RadioButton42"
         Me.RadioButton42.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton42.TabIndex = 0
-        Me.RadioButton42.Text = ""
+        Me.RadioButton42.Text = "الباقي بعد الدفعة الأولى"
         '
         'RadioButton41
         '
@@ -1573,7 +1573,7 @@ Partial Class Form87
         Me.RadioButton41.Name = "RadioButton41"
         Me.RadioButton41.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton41.TabIndex = 1
-        Me.RadioButton41.Text = ""
+        Me.RadioButton41.Text = "السعر الكامل"
         '
         'Panel19
         '
@@ -3173,7 +3173,7 @@ Partial Class Form87
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(120, 20)
         Me.Label137.TabIndex = 168
-        Me.Label137.Text = ""
+        Me.Label137.Text = "نسبة الفائدة السنوية"
         '
         'Label138
         '
@@ -3189,7 +3189,7 @@ Partial Class Form87
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 170
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "بالتقسيط"
         '
         'Label139
         '
@@ -3197,7 +3197,7 @@ Partial Class Form87
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
         Me.Label139.TabIndex = 171
-        Me.Label139.Text = ""
+        Me.Label139.Text = "المدة بالأشهر"
         '
         'Label140
         '
@@ -3221,7 +3221,7 @@ Partial Class Form87
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(120, 20)
         Me.Label142.TabIndex = 174
-        Me.Label142.Text = ""
+        Me.Label142.Text = "تحسب الفائدة على"
         '
         'Label144
         '
