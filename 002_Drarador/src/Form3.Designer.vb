@@ -592,7 +592,7 @@ Partial Class Form3
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 40
-        Me.Button4.Text = "إلغاء"
+        Me.Button4.Text = "إضافة"
         '
         'Button5
         '
@@ -608,7 +608,7 @@ Partial Class Form3
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 42
-        Me.Button6.Text = "عرض الحسابات"
+        Me.Button6.Text = "حفظ التعديلات"
         '
         'Button7
         '
@@ -632,7 +632,7 @@ Partial Class Form3
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 45
-        Me.Button9.Text = "عرض الحسابات"
+        Me.Button9.Text = "حفظ"
         '
         'Button10
         '
@@ -688,7 +688,7 @@ Partial Class Form3
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 52
-        Me.Button16.Text = "الحسابات"
+        Me.Button16.Text = "موافق"
         '
         'Button17
         '
@@ -984,7 +984,7 @@ Partial Class Form3
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 87
-        Me.Label35.Text = "الحسابات"
+        Me.Label35.Text = "موافق"
         '
         'Label34
         '
@@ -1306,7 +1306,7 @@ Partial Class Form3
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 117
-        Me.Label47.Text = "عرض الحسابات"
+        Me.Label47.Text = "حفظ"
         '
         'Label48
         '
@@ -1347,7 +1347,7 @@ Partial Class Form3
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 122
-        Me.Label51.Text = "عرض الحسابات"
+        Me.Label51.Text = "حفظ التعديلات"
         '
         'Label52
         '
@@ -1396,7 +1396,7 @@ Partial Class Form3
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 128
-        Me.Label56.Text = "إلغاء"
+        Me.Label56.Text = "إضافة"
         '
         'DateTimePicker1
         '
