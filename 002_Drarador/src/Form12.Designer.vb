@@ -346,7 +346,7 @@ Partial Class Form12
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 3
-        Me.Button22.Text = "إلغاء"
+        Me.Button22.Text = "إضافة"
         '
         'Button23
         '
@@ -354,7 +354,7 @@ Partial Class Form12
         Me.Button23.Name = "Button23"
         Me.Button23.Size = New System.Drawing.Size(100, 26)
         Me.Button23.TabIndex = 4
-        Me.Button23.Text = "مسح"
+        Me.Button23.Text = "إلغاء"
         '
         'ContextMenu1
         '
@@ -958,7 +958,7 @@ Partial Class Form12
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 58
-        Me.Label88.Text = "مسح"
+        Me.Label88.Text = "إلغاء"
         '
         'Label89
         '
@@ -966,7 +966,7 @@ Partial Class Form12
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 59
-        Me.Label89.Text = "إلغاء"
+        Me.Label89.Text = "إضافة"
         '
         'Label90
         '
@@ -1259,7 +1259,7 @@ Partial Class Form12
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 95
-        Me.Label17.Text = "حفظ"
+        Me.Label17.Text = "حفظ وإغلاق"
         '
         'Label16
         '
@@ -1307,7 +1307,7 @@ Partial Class Form12
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 101
-        Me.Label12.Text = "الأول"
+        Me.Label12.Text = "الأخير"
         '
         'Label11
         '
@@ -1331,7 +1331,7 @@ Partial Class Form12
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 104
-        Me.Label9.Text = "الأخير"
+        Me.Label9.Text = "الأول"
         '
         'DataGrid1
         '
