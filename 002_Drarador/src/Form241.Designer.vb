@@ -23,6 +23,7 @@ Partial Class Form241
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
+        Me.Column53 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Column54 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column30 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column50 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -308,11 +309,16 @@ Partial Class Form241
         '
         Me.DataGridView2.AllowUserToAddRows = False
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column54, Me.Column30, Me.Column50, Me.Column51, Me.Column52, Me.Column31, Me.Column33, Me.Column34, Me.Column35, Me.Column36, Me.Column37, Me.Column38, Me.Column39, Me.Column40, Me.Column41, Me.Column42, Me.Column45, Me.Column46, Me.Column47, Me.Column48, Me.Column44})
+        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column53, Me.Column44, Me.Column54, Me.Column30, Me.Column50, Me.Column51, Me.Column52, Me.Column31, Me.Column33, Me.Column34, Me.Column35, Me.Column36, Me.Column37, Me.Column38, Me.Column39, Me.Column40, Me.Column41, Me.Column42, Me.Column45, Me.Column46, Me.Column47, Me.Column48})
         Me.DataGridView2.Location = New System.Drawing.Point(8, 111)
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.Size = New System.Drawing.Size(760, 200)
         Me.DataGridView2.TabIndex = 13
+        '
+        'Column53
+        '
+        Me.Column53.HeaderText = "تحديد"
+        Me.Column53.Name = "Column53"
         '
         'Column54
         '
@@ -1358,6 +1364,7 @@ Partial Class Form241
     Friend WithEvents MenuItem20 As System.Windows.Forms.MenuItem
     Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Column44 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column53 As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
 
 End Class

@@ -286,6 +286,7 @@ Partial Public Class Form241
             ListBox2.Visible = False
             Label29.Text = "0"
             Lode_comb3()
+            TextBox1.Text = 1
             TextBox7.Text = ""
             TextBox3.Text = ""
             ComboBox19.Text = ""
