@@ -142,9 +142,11 @@ Public Class Form82
     Public Sub delet_record10(table_name As String, t1 As String, t2 As String)
         Dim strSQL As String
         strSQL = "delete from " & table_name & " where " & t1 & " = @t2"
-        ' This uses the shared oCmd's connection, which insert_record_li100 replaces on every
-        ' call. Only the value is a parameter; the table and column names are joined into the SQL
-        ' text.
+        ' A connection to the company's database, as insert_record_li100 makes: the shared oCmd may
+        ' still hold another database's (the login leaves it on dsorce). Only the value is a
+        ' parameter; the table and column names are joined into the SQL text.
+        oCmd = New SqlCommand
+        oCmd.Connection = New SqlConnection(CSUD)
         Dim oCmd1 As New SqlCommand(strSQL, oCmd.Connection)
         oCmd1.Parameters.AddWithValue("@t2", If(t2, ""))
         Try
