@@ -320,6 +320,13 @@ Partial Public Class Form48
     End Sub
 
     ''' <summary>
+    ''' The tree shows the saved groups when the screen opens.
+    ''' </summary>
+    Private Sub Form48_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        lode_tree()
+    End Sub
+
+    ''' <summary>
     ''' Starts a new entry on the tab that takes focus: groups first, then designs.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
@@ -447,6 +454,7 @@ Partial Public Class Form48
                     ' The second name falls back to the first name when it is left blank.
                     If TextBox25.Text.Trim = "" Then TextBox25.Text = TextBox2.Text.Trim
                     save_grop()
+                    lode_tree()
                     If close_lan = "1" Or close_lan = "3" Then
                         MsgBox("تم اضافة المجموعة", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     ElseIf close_lan = "2" Then
@@ -525,7 +533,7 @@ Partial Public Class Form48
 
     Public Sub save_grop()
         Try
-            insert_record01("libraw03", "", TextBox1.Text.Trim, TextBox2.Text.Trim, "", "", "", "1", "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            insert_record01("libraw03", "", TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox25.Text.Trim, "", "", "1", "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.ApplicationModal, "DorroRio - A4524")
