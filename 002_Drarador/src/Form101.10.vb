@@ -17,7 +17,7 @@ Partial Public Class Form101
         Dim acc_name As String
         'نتأكد من أن كل حسابات القيود موجودة
         For i = 0 To lin
-            acount_exist(DataGrid1.Item(i, 2).ToString)
+            acount_exist(DataGrid1.Item(i, 4).ToString)
         Next
         'إذا لم تكن الحسابات كلها موجودة
         If acoex = 1 Then
@@ -42,25 +42,25 @@ Partial Public Class Form101
                 ' Account and counter-account names go through Modify_table three times here and
                 ' in both loops of the edit branch; all of these places must keep the same chain,
                 ' or the deletes will not reach the ledgers these inserts write to.
-                acc_name = Modify_table(DataGrid1.Item(i, 2).ToString)
+                acc_name = Modify_table(DataGrid1.Item(i, 4).ToString)
                 acc_name = Modify_table(acc_name)
                 acc_name = Modify_table(acc_name)
                 name2 = Modify_table(TextBox3.Text.Trim)
                 name2 = Modify_table(name2)
                 name2 = Modify_table(name2)
                 'في سجل العمليات
-                insert_record1("bond4", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3) & DataGrid1.Item(i, 2), date1, Modify_num(new_number + 1), "يومية", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, cardenal, orderz, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record1("bond4", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5) & DataGrid1.Item(i, 4), date1, Modify_num(new_number + 1), "يومية", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, cardenal, orderz, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
                 ' The two amount columns are passed in swapped order to the line's ledger and to
                 ' the counter ledger, and again to the two daily rows, so each side of the entry
                 ' mirrors the other.
-                insert_record(acc_name, DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3), date1, new_number + 1, "يومية", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                insert_record(name2, DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim, DataGrid1.Item(i, 3) & "  " & DataGrid1.Item(i, 2), date1 _
+                insert_record(acc_name, DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5), date1, new_number + 1, "يومية", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record(name2, DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim, DataGrid1.Item(i, 5) & "  " & DataGrid1.Item(i, 4), date1 _
                               , new_number + 1, "يومية", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 ' Daily rows are keyed by the text "يومية " plus the voucher number, so voucher 42
                 ' gives "يومية 42"; delet_record1 in the edit branch builds the same text to
                 ' remove them, so the prefix and its space must match exactly.
-                insert_record5("daily", DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), TextBox2.Text, date1, "يومية " & (new_number + 1), " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record5("daily", DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), TextBox2.Text, date1, "يومية " & (new_number + 1), " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 insert_record5("daily", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim, TextBox2.Text, date1, "يومية " & (new_number + 1), " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             Next
@@ -98,17 +98,17 @@ Partial Public Class Form101
             ProgressBar1.Value = 80
             'إعادة إدخال القيد
             For i = 0 To lin
-                acc_name = Modify_table(DataGrid1.Item(i, 2).ToString)
+                acc_name = Modify_table(DataGrid1.Item(i, 4).ToString)
                 acc_name = Modify_table(acc_name)
                 acc_name = Modify_table(acc_name)
                 name2 = Modify_table(TextBox3.Text.Trim)
                 name2 = Modify_table(name2)
                 name2 = Modify_table(name2)
                 'في سجل العمليات
-                insert_record1("bond4", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3).ToString, date1, Modify_num(old_number), "يومية", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, car, orderz, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                insert_record(acc_name, DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3).ToString, date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                insert_record(name2, DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim, DataGrid1.Item(i, 3).ToString, date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                insert_record5("daily", DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), TextBox2.Text, date1, "يومية " & (old_number), " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record1("bond4", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5).ToString, date1, Modify_num(old_number), "يومية", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, car, orderz, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record(acc_name, DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5).ToString, date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record(name2, DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim, DataGrid1.Item(i, 5).ToString, date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record5("daily", DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), TextBox2.Text, date1, "يومية " & (old_number), " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 insert_record5("daily", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim, TextBox2.Text, date1, "يومية " & (old_number), " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             Next

@@ -47,7 +47,7 @@ Partial Public Class Form101
         End If
         For i = 0 To lin
 
-            acount_exist(DataGrid1.Item(i, 2).ToString)
+            acount_exist(DataGrid1.Item(i, 4).ToString)
         Next
 
         '-----------------------------------------
@@ -253,7 +253,7 @@ Partial Public Class Form101
                                "", "", "", "", "", "", "", "", "", "", "", "")
 
                 insert_record(name1, DataGrid1.Item(i, 1),
-                              DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3).ToString, date1,
+                              DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5).ToString, date1,
                               new_number + 1, "يومية", TextBox2.Text,
                               cardenal, orderz, 0, 0, 0,
                               ComboBox19.Text.Trim, DataGrid1.Item(i, 0),
@@ -261,7 +261,7 @@ Partial Public Class Form101
                               "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
                 insert_record(f, DataGrid1.Item(i, 0),
-                              DataGrid1.Item(i, 1), TextBox3.Text.Trim, DataGrid1.Item(i, 3).ToString, date1,
+                              DataGrid1.Item(i, 1), TextBox3.Text.Trim, DataGrid1.Item(i, 5).ToString, date1,
                               new_number + 1, "يومية", TextBox2.Text,
                               cardenal, orderz, 0, 0, 0,
                               ComboBox19.Text.Trim, DataGrid1.Item(i, 0),
@@ -269,7 +269,7 @@ Partial Public Class Form101
                               "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
                 insert_record5("daily", DataGrid1.Item(i, 1),
-                               DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), TextBox2.Text, date1,
+                               DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), TextBox2.Text, date1,
                                "يومية " & new_number + 1, " ", Label78.Text, DomainUpDown1.Text,
                                cardenal, orderz,
                                0, 0, 0, ComboBox19.Text.Trim,

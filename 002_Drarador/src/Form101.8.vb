@@ -134,7 +134,7 @@ Partial Public Class Form101
             lin = lin - 1
         End Try
         For i = 0 To lin
-            nal = DataGrid1.Item(i, 2).ToString()
+            nal = DataGrid1.Item(i, 4).ToString()
             strSQL = "select * from treetable where acom = @acom"
 
             Dim data_set As New DataSet
@@ -158,7 +158,7 @@ Partial Public Class Form101
         Next
 
         For i = 0 To lin
-            nal = modify_table(DataGrid1.Item(i, 2).ToString())
+            nal = modify_table(DataGrid1.Item(i, 4).ToString())
             nal = modify_table(nal)
             nal = modify_table(nal)
             strSQL = "select * from " & nal
@@ -306,16 +306,16 @@ Lisa:
         ProgressBar1.Value = 80
         For i = 0 To lin
 
-            name1 = modify_table(DataGrid1.Item(i, 2).ToString())
+            name1 = modify_table(DataGrid1.Item(i, 4).ToString())
             name1 = modify_table(name1)
             name1 = modify_table(name1)
             nal = modify_table(TextBox3.Text.Trim())
             nal = modify_table(nal)
             nal = modify_table(nal)
-            insert_record1("bond4", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3).ToString(), date1, modify_num(old_number), "يومية", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, car, orderz, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            insert_record(name1, DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), DataGrid1.Item(i, 3).ToString(), date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            insert_record(nal, DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim(), DataGrid1.Item(i, 3).ToString(), date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            insert_record5("daily", DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 2), TextBox2.Text, date1, "يومية " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            insert_record1("bond4", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5).ToString(), date1, modify_num(old_number), "يومية", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, car, orderz, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            insert_record(name1, DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), DataGrid1.Item(i, 5).ToString(), date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            insert_record(nal, DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim(), DataGrid1.Item(i, 5).ToString(), date1, old_number, "يومية", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            insert_record5("daily", DataGrid1.Item(i, 1), DataGrid1.Item(i, 0), DataGrid1.Item(i, 4), TextBox2.Text, date1, "يومية " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             insert_record5("daily", DataGrid1.Item(i, 0), DataGrid1.Item(i, 1), TextBox3.Text.Trim(), TextBox2.Text, date1, "يومية " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 

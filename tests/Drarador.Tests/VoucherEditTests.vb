@@ -37,6 +37,47 @@ Public Class VoucherEditTests
                     End Sub)
     End Sub
 
+    ' Vouchers > journal voucher (Form101): a saved voucher (100 received on one account, 100 paid on another)
+    ' opened by its number, its amounts changed to 250 and saved with Edit and its Yes keeps its lines on those
+    ' accounts with the new amounts.
+    <Fact>
+    Public Sub AJournalVoucherOpenedAndChangedSavesItsLines()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2437'").Single()("acom"))
+        Dim b = CStr(Rows("select * from treetable where anumber = '2438'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form101", Sub() ProgramFixture.ClickMenu(f, "ButtonItem92")), Form101)
+                        Dim number = v.TextBox1.Text
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        For Each line In {New With {.Row = 0, .Col = 0, .Account = a}, New With {.Row = 1, .Col = 1, .Account = b}}
+                            Edit(v.DataGrid1, line.Row, line.Col, "100")
+                            Edit(v.DataGrid1, line.Row, 2, bas42)
+                            Edit(v.DataGrid1, line.Row, 3, "1")
+                            Edit(v.DataGrid1, line.Row, 4, line.Account)
+                            Edit(v.DataGrid1, line.Row, 5, "B24F")
+                        Next
+                        Click(v.Label20)
+                        v.Button8.PerformClick()
+                        Application.DoEvents()
+                        v.TextBox1.Text = number
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        v.DataGrid1.Focus()
+                        Edit(v.DataGrid1, 0, 0, "250")
+                        Edit(v.DataGrid1, 1, 1, "250")
+                        v.DataGrid1.CurrentCell = New DataGridCell(1, 5)
+                        Application.DoEvents()
+                        Click(v.Label25)
+                        v.Button5.PerformClick()
+                        Application.DoEvents()
+                        Assert.True(Rows("select * from bond4 where acount = '" & a & "' and debt = '250' and declaration = 'B24F'").Count = 1 AndAlso
+                                    Rows("select * from bond4 where acount = '" & b & "' and credit = '250' and declaration = 'B24F'").Count = 1,
+                                    String.Join(" | ", boxes.Texts) & " / " & String.Join(";", Rows("select * from bond4").Select(Function(r) String.Join(",", r.ItemArray))))
+                    End Sub)
+    End Sub
+
     ' The company as FormEventsBTests makes it (financial year, a store), the accounts 2437 and 2438 added in the
     ' accounts tree (Form113), and a box chosen in the voucher options (Form109) for the vouchers that have none.
     Private Function Company() As Form1
