@@ -52,6 +52,7 @@ Partial Public Class Form90
             Label53_MouseMove(sender, Nothing)
             GroupBox6.Visible = False
             old_number = Val(TextBox1.Text.Trim)
+            old_name = TextBox3.Text
             Label55_Click(sender, e)
             updat = 0
             Label26_Click(sender, e)

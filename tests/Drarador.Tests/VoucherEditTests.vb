@@ -10,7 +10,8 @@ Public Class VoucherEditTests
     End Sub
 
     ' Instalments > instalment receipt (Form90): a line of 150 on a customer account that has an instalment card
-    ' (made in Form89) takes the card's number and, saved with the confirmation's Yes, is kept with it.
+    ' (made in Form89) takes the card's number and, saved with the confirmation's Yes, is kept with it, with no
+    ' message on the way.
     <Fact>
     Public Sub AnInstalmentReceiptWithALineSavesItsCard()
         Dim f = Company()
@@ -23,6 +24,7 @@ Public Class VoucherEditTests
                             card.Close()
                         End If
                         Dim number = CStr(Val(Rows("select * from drarador004 where taa02 = '" & a & "'").Single()("taa01")))
+                        Dim shown = boxes.Texts.Count
                         Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
                         v.DataGrid1.Focus()
                         Application.DoEvents()
@@ -32,7 +34,8 @@ Public Class VoucherEditTests
                         Application.DoEvents()
                         Click(v.Label21)
                         Click(v.Label51)
-                        Assert.True(Rows("select * from drarador005 where acount = '" & a & "' and credit = '150' and bon2 = '" & number & "'").Count = 1,
+                        Assert.True(boxes.Texts.Count = shown AndAlso
+                                    Rows("select * from drarador005 where acount = '" & a & "' and credit = '150' and bon2 = '" & number & "'").Count = 1,
                                     String.Join(" | ", boxes.Texts))
                     End Sub)
     End Sub
