@@ -10,7 +10,8 @@ Public Class VoucherEditTests
     End Sub
 
     ' Instalments > instalment receipt (Form90): a line of 150 on a customer account that has an instalment card
-    ' (made in Form89) takes the card's number and, saved with the confirmation's Yes, is kept with it.
+    ' (made in Form89) takes the card's number and, saved with the confirmation's Yes, is kept with it, with no
+    ' message on the way.
     <Fact>
     Public Sub AnInstalmentReceiptWithALineSavesItsCard()
         Dim f = Company()
@@ -23,6 +24,7 @@ Public Class VoucherEditTests
                             card.Close()
                         End If
                         Dim number = CStr(Val(Rows("select * from drarador004 where taa02 = '" & a & "'").Single()("taa01")))
+                        Dim shown = boxes.Texts.Count
                         Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
                         v.DataGrid1.Focus()
                         Application.DoEvents()
@@ -32,8 +34,50 @@ Public Class VoucherEditTests
                         Application.DoEvents()
                         Click(v.Label21)
                         Click(v.Label51)
-                        Assert.True(Rows("select * from drarador005 where acount = '" & a & "' and credit = '150' and bon2 = '" & number & "'").Count = 1,
+                        Assert.True(boxes.Texts.Count = shown AndAlso
+                                    Rows("select * from drarador005 where acount = '" & a & "' and credit = '150' and bon2 = '" & number & "'").Count = 1,
                                     String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Vouchers > journal voucher (Form101): a saved voucher (100 received on one account, 100 paid on another)
+    ' opened by its number, its amounts changed to 250 and saved with Edit and its Yes keeps its lines on those
+    ' accounts with the new amounts.
+    <Fact>
+    Public Sub AJournalVoucherOpenedAndChangedSavesItsLines()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2437'").Single()("acom"))
+        Dim b = CStr(Rows("select * from treetable where anumber = '2438'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form101", Sub() ProgramFixture.ClickMenu(f, "ButtonItem92")), Form101)
+                        Dim number = v.TextBox1.Text
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        For Each line In {New With {.Row = 0, .Col = 0, .Account = a}, New With {.Row = 1, .Col = 1, .Account = b}}
+                            Edit(v.DataGrid1, line.Row, line.Col, "100")
+                            Edit(v.DataGrid1, line.Row, 2, bas42)
+                            Edit(v.DataGrid1, line.Row, 3, "1")
+                            Edit(v.DataGrid1, line.Row, 4, line.Account)
+                            Edit(v.DataGrid1, line.Row, 5, "B24F")
+                        Next
+                        Click(v.Label20)
+                        v.Button8.PerformClick()
+                        Application.DoEvents()
+                        v.TextBox1.Text = number
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        v.DataGrid1.Focus()
+                        Edit(v.DataGrid1, 0, 0, "250")
+                        Edit(v.DataGrid1, 1, 1, "250")
+                        v.DataGrid1.CurrentCell = New DataGridCell(1, 5)
+                        Application.DoEvents()
+                        Click(v.Label25)
+                        v.Button5.PerformClick()
+                        Application.DoEvents()
+                        Assert.True(Rows("select * from bond4 where acount = '" & a & "' and debt = '250' and declaration = 'B24F'").Count = 1 AndAlso
+                                    Rows("select * from bond4 where acount = '" & b & "' and credit = '250' and declaration = 'B24F'").Count = 1,
+                                    String.Join(" | ", boxes.Texts) & " / " & String.Join(";", Rows("select * from bond4").Select(Function(r) String.Join(",", r.ItemArray))))
                     End Sub)
     End Sub
 
