@@ -9,7 +9,7 @@ Partial Public Class Form12
     Inherits System.Windows.Forms.Form
 
     Private Sub Button17_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Enter
-        Label40_MouseMove(sender, Nothing)
+        Label50_MouseMove(sender, Nothing)
         Label39_MouseMove(sender, Nothing)
     End Sub
 

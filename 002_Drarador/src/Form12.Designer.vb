@@ -1683,35 +1683,40 @@ Partial Class Form12
         '
         'GroupBox2
         '
+        Me.GroupBox2.Controls.Add(Me.Label38)
+        Me.GroupBox2.Controls.Add(Me.Label39)
+        Me.GroupBox2.Controls.Add(Me.Label40)
+        Me.GroupBox2.Controls.Add(Me.Button17)
+        Me.GroupBox2.Controls.Add(Me.Button18)
         Me.GroupBox2.Location = New System.Drawing.Point(130, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox2.Size = New System.Drawing.Size(262, 106)
         Me.GroupBox2.TabIndex = 145
         Me.GroupBox2.Text = "تأكيد الحذف"
         Me.GroupBox2.Visible = False
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(754, 1306)
+        Me.Label40.Location = New System.Drawing.Point(134, 46)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
-        Me.Label40.TabIndex = 146
-        Me.Label40.Text = ""
+        Me.Label40.TabIndex = 2
+        Me.Label40.Text = "إغلاق"
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(8, 1338)
+        Me.Label39.Location = New System.Drawing.Point(8, 46)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
-        Me.Label39.TabIndex = 147
-        Me.Label39.Text = ""
+        Me.Label39.TabIndex = 1
+        Me.Label39.Text = "حذف"
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(134, 1338)
+        Me.Label38.Location = New System.Drawing.Point(8, 20)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(120, 20)
-        Me.Label38.TabIndex = 148
+        Me.Label38.Size = New System.Drawing.Size(246, 20)
+        Me.Label38.TabIndex = 0
         Me.Label38.Text = ""
         '
         'Label50
@@ -1724,19 +1729,19 @@ Partial Class Form12
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(386, 1338)
+        Me.Button18.Location = New System.Drawing.Point(134, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
-        Me.Button18.TabIndex = 150
-        Me.Button18.Text = ""
+        Me.Button18.TabIndex = 4
+        Me.Button18.Text = "إغلاق"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(492, 1338)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
-        Me.Button17.TabIndex = 151
-        Me.Button17.Text = ""
+        Me.Button17.TabIndex = 3
+        Me.Button17.Text = "حذف"
         '
         'GroupBox3
         '
@@ -2259,12 +2264,7 @@ Partial Class Form12
         Me.Controls.Add(Me.Label59)
         Me.Controls.Add(Me.Button16)
         Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.Label50)
-        Me.Controls.Add(Me.Button18)
-        Me.Controls.Add(Me.Button17)
         Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label41)
         Me.Controls.Add(Me.Label42)
