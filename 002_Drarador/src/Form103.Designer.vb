@@ -2599,7 +2599,7 @@ Partial Class Form103
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 132
-        Me.Label94.Text = "المندوب"
+        Me.Label94.Text = "الرقم الضريبي للمشتري"
         '
         'TextBox28
         '
@@ -3524,7 +3524,7 @@ Partial Class Form103
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "اشتقاق معنوي"
+        Me.RadioButton7.Text = "يبدأ بـ"
         '
         'RadioButton6
         '
@@ -3532,7 +3532,7 @@ Partial Class Form103
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "اشتقاق صوتي"
+        Me.RadioButton6.Text = "يحتوي على"
         '
         'ComboBox1
         '

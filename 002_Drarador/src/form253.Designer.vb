@@ -2472,7 +2472,7 @@ Partial Class form253
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 144
-        Me.Label94.Text = "المندوب"
+        Me.Label94.Text = "الرقم الضريبي للمشتري"
         '
         'TextBox28
         '
@@ -3622,7 +3622,7 @@ Partial Class form253
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = "اشتقاق معنوي"
+        Me.RadioButton7.Text = "يبدأ بـ"
         '
         'RadioButton6
         '
@@ -3630,7 +3630,7 @@ Partial Class form253
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = "اشتقاق صوتي"
+        Me.RadioButton6.Text = "يحتوي على"
         '
         'Panel6
         '
