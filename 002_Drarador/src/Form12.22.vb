@@ -42,15 +42,15 @@ Partial Public Class Form12
     ''' <summary>
     ''' GroupBox2: Label39 and Label40 are its choices (Button17, Button18), Label50 its frame.
     ''' </summary>
-    Private Sub Label39_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label39.MouseMove
+    Private Sub Label39_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Label39.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
     End Sub
 
-    Private Sub Label40_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label40.MouseMove
+    Private Sub Label40_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Label40.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
     End Sub
 
-    Private Sub Label50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label50.MouseMove
+    Private Sub Label50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Label39.Font = New Font("Traditional Arabic", 14, FontStyle.Regular)
         Label40.Font = New Font("Traditional Arabic", 14, FontStyle.Regular)
     End Sub
