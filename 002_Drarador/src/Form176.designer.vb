@@ -481,7 +481,7 @@ Partial Class Form176
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 8
-        Me.Label42.Text = ""
+        Me.Label42.Text = "دفعة مسجلة"
         '
         'Label44
         '
@@ -525,7 +525,7 @@ Partial Class Form176
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 14
-        Me.Label52.Text = ""
+        Me.Label52.Text = "طريقة التسليم"
         '
         'DataGridView2
         '
@@ -800,7 +800,7 @@ Partial Class Form176
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 18
-        Me.Label217.Text = ""
+        Me.Label217.Text = "تاريخ الفاتورة"
         '
         'Label55
         '
@@ -830,7 +830,7 @@ Partial Class Form176
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 22
-        Me.Label46.Text = ""
+        Me.Label46.Text = "المتبقي"
         '
         'Label47
         '
@@ -895,7 +895,7 @@ Partial Class Form176
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "طباعة الجدول"
         '
         'ToolStripButton1
         '
@@ -1006,7 +1006,7 @@ Partial Class Form176
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 27
-        Me.Label3.Text = ""
+        Me.Label3.Text = "العملة"
         '
         'ComboBox3
         '
@@ -1028,7 +1028,7 @@ Partial Class Form176
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 30
-        Me.Label9.Text = ""
+        Me.Label9.Text = "سعر الصرف"
         '
         'RadioButton1
         '
@@ -1419,7 +1419,7 @@ Partial Class Form176
         '
         'Column25
         '
-        Me.Column25.HeaderText = ""
+        Me.Column25.HeaderText = "الأوصاف"
         Me.Column25.Name = "Column25"
         '
         'Column12
@@ -1444,17 +1444,17 @@ Partial Class Form176
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "العرض"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الارتفاع"
         Me.Column23.Name = "Column23"
         '
         'Column57
         '
-        Me.Column57.HeaderText = ""
+        Me.Column57.HeaderText = "العدد"
         Me.Column57.Name = "Column57"
         '
         'Column3
@@ -1464,7 +1464,7 @@ Partial Class Form176
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "الهدية"
         Me.Column14.Name = "Column14"
         '
         'Column4
@@ -1474,7 +1474,7 @@ Partial Class Form176
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الوحدة"
         Me.Column19.Name = "Column19"
         '
         'Column7
@@ -1499,7 +1499,7 @@ Partial Class Form176
         '
         'Column43
         '
-        Me.Column43.HeaderText = ""
+        Me.Column43.HeaderText = "قيمة الضريبة"
         Me.Column43.Name = "Column43"
         '
         'Column10
@@ -1514,7 +1514,7 @@ Partial Class Form176
         '
         'Column49
         '
-        Me.Column49.HeaderText = ""
+        Me.Column49.HeaderText = "الإجمالي شامل الضريبة"
         Me.Column49.Name = "Column49"
         '
         'Column55
@@ -1539,17 +1539,17 @@ Partial Class Form176
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الكمية العددية"
         Me.Column5.Name = "Column5"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة العددية"
         Me.Column6.Name = "Column6"
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "الوحدة العددية"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -1559,7 +1559,7 @@ Partial Class Form176
         '
         'Column26
         '
-        Me.Column26.HeaderText = ""
+        Me.Column26.HeaderText = "الموقع"
         Me.Column26.Name = "Column26"
         '
         'Column28
@@ -1643,7 +1643,7 @@ Partial Class Form176
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 56
-        Me.Label32.Text = ""
+        Me.Label32.Text = "قيمة الضريبة"
         '
         'Label33
         '
@@ -1887,7 +1887,7 @@ Partial Class Form176
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 79
-        Me.Label16.Text = ""
+        Me.Label16.Text = "نوع المبيعات"
         '
         'ListBox7
         '
@@ -2098,7 +2098,7 @@ Partial Class Form176
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 107
-        Me.Label7.Text = ""
+        Me.Label7.Text = "اسم الزبون"
         '
         'Label6
         '
@@ -2258,7 +2258,7 @@ Partial Class Form176
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New System.Drawing.Size(120, 20)
         Me.Label125.TabIndex = 128
-        Me.Label125.Text = ""
+        Me.Label125.Text = "نسبة الخصم"
         '
         'Label126
         '
@@ -2322,7 +2322,7 @@ Partial Class Form176
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -2330,7 +2330,7 @@ Partial Class Form176
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "اشتقاق معنوي"
         '
         'RadioButton6
         '
@@ -2338,7 +2338,7 @@ Partial Class Form176
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "اشتقاق صوتي"
         '
         'PrintDocument1
         '
