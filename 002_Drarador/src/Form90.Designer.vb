@@ -329,7 +329,7 @@ Partial Class Form90
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox9.TabIndex = 9
-        Me.GroupBox9.Text = ""
+        Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
@@ -402,7 +402,7 @@ Partial Class Form90
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox11.TabIndex = 18
-        Me.GroupBox11.Text = ""
+        Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
@@ -443,7 +443,7 @@ Partial Class Form90
         Me.GroupBox12.Name = "GroupBox12"
         Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox12.TabIndex = 23
-        Me.GroupBox12.Text = ""
+        Me.GroupBox12.Text = "حساب غير موجود"
         Me.GroupBox12.Visible = False
         '
         'Label84
@@ -508,7 +508,7 @@ Partial Class Form90
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 31
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "إرسال رسالة للزبون"
         '
         'DateTimePicker2
         '
@@ -556,7 +556,7 @@ Partial Class Form90
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
         Me.GroupBox23.TabIndex = 37
-        Me.GroupBox23.Text = ""
+        Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
         '
         'Button52
@@ -573,7 +573,7 @@ Partial Class Form90
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 38
-        Me.Button51.Text = ""
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -978,7 +978,7 @@ Partial Class Form90
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox1.TabIndex = 90
-        Me.GroupBox1.Text = ""
+        Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
         '
         'Label28
@@ -1012,7 +1012,7 @@ Partial Class Form90
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
         Me.GroupBox2.TabIndex = 93
-        Me.GroupBox2.Text = ""
+        Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
         '
         'TextBox4
@@ -1108,7 +1108,7 @@ Partial Class Form90
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
         Me.GroupBox3.TabIndex = 104
-        Me.GroupBox3.Text = ""
+        Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
         '
         'TextBox10
@@ -1171,17 +1171,17 @@ Partial Class Form90
         'MenuItem2
         '
         Me.MenuItem2.Index = 3
-        Me.MenuItem2.Text = ""
+        Me.MenuItem2.Text = "حذف"
         '
         'MenuItem4
         '
         Me.MenuItem4.Index = 4
-        Me.MenuItem4.Text = ""
+        Me.MenuItem4.Text = "حفظ التعديلات"
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 5
-        Me.MenuItem5.Text = ""
+        Me.MenuItem5.Text = "إلغاء"
         '
         'MenuItem6
         '
@@ -1191,12 +1191,12 @@ Partial Class Form90
         'MenuItem3
         '
         Me.MenuItem3.Index = 7
-        Me.MenuItem3.Text = ""
+        Me.MenuItem3.Text = "إضافة حساب"
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 8
-        Me.MenuItem7.Text = ""
+        Me.MenuItem7.Text = "حفظ"
         '
         'Label37
         '
@@ -1293,7 +1293,7 @@ Partial Class Form90
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
         Me.GroupBox5.TabIndex = 118
-        Me.GroupBox5.Text = ""
+        Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
         '
         'Label49
@@ -1326,7 +1326,7 @@ Partial Class Form90
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox6.TabIndex = 121
-        Me.GroupBox6.Text = ""
+        Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label2
@@ -1367,7 +1367,7 @@ Partial Class Form90
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox7.TabIndex = 126
-        Me.GroupBox7.Text = ""
+        Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
@@ -1430,7 +1430,7 @@ Partial Class Form90
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox8.TabIndex = 134
-        Me.GroupBox8.Text = ""
+        Me.GroupBox8.Text = "تأكيد إضافة الحساب"
         Me.GroupBox8.Visible = False
         '
         'Label59
@@ -1485,7 +1485,7 @@ Partial Class Form90
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
         Me.GroupBox10.TabIndex = 141
-        Me.GroupBox10.Text = ""
+        Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
@@ -1566,7 +1566,7 @@ Partial Class Form90
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 151
-        Me.Label63.Text = ""
+        Me.Label63.Text = "تجاهل وإضافة"
         '
         'Label73
         '
@@ -1597,7 +1597,7 @@ Partial Class Form90
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 155
-        Me.Button1.Text = ""
+        Me.Button1.Text = "تجاهل وإضافة"
         '
         'Button2
         '
@@ -1682,22 +1682,22 @@ Partial Class Form90
         'ToolStripMenuItem03
         '
         Me.ToolStripMenuItem03.Name = "ToolStripMenuItem03"
-        Me.ToolStripMenuItem03.Text = ""
+        Me.ToolStripMenuItem03.Text = "حذف"
         '
         'ToolStripMenuItem02
         '
         Me.ToolStripMenuItem02.Name = "ToolStripMenuItem02"
-        Me.ToolStripMenuItem02.Text = ""
+        Me.ToolStripMenuItem02.Text = "حفظ التعديلات"
         '
         'ToolStripMenuItem01
         '
         Me.ToolStripMenuItem01.Name = "ToolStripMenuItem01"
-        Me.ToolStripMenuItem01.Text = ""
+        Me.ToolStripMenuItem01.Text = "حفظ"
         '
         'ToolStripMenuItem04
         '
         Me.ToolStripMenuItem04.Name = "ToolStripMenuItem04"
-        Me.ToolStripMenuItem04.Text = ""
+        Me.ToolStripMenuItem04.Text = "جديد"
         '
         'ToolStripMenuItem3
         '
