@@ -525,7 +525,7 @@ Partial Class Form176
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 14
-        Me.Label52.Text = "طريقة التسليم"
+        Me.Label52.Text = ""
         '
         'DataGridView2
         '
@@ -800,7 +800,7 @@ Partial Class Form176
         Me.Label217.Name = "Label217"
         Me.Label217.Size = New System.Drawing.Size(120, 20)
         Me.Label217.TabIndex = 18
-        Me.Label217.Text = "تاريخ الفاتورة"
+        Me.Label217.Text = ""
         '
         'Label55
         '
