@@ -559,4 +559,23 @@ Partial Public Class Form90
 
     End Sub
 
+    ''' <summary>
+    ''' Each menu item only forwards to the matching label's click handler, as in Form8.
+    ''' </summary>
+    Private Sub ToolStripMenuItem01_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem01.Click
+        Label21_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripMenuItem03_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem03.Click
+        Label24_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripMenuItem02_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem02.Click
+        Label25_Click(sender, e)
+    End Sub
+
+    Private Sub ToolStripMenuItem04_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem04.Click
+        Label26_Click(sender, e)
+    End Sub
+
 End Class
