@@ -530,6 +530,9 @@ Partial Public Class Form67
 
             ToolStripCombo3()
             ToolStripCombo6()
+            ' A missing store or cash account closed the screen there: its load stops (going on reached
+            ' the closed grid, A3065).
+            If IsDisposed Then Exit Sub
             Lod_c12()
             Lode_comb3()
             If bas717 = "1" Then
