@@ -239,7 +239,7 @@ Partial Class Form240
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 11
-        Me.Label5.Text = ""
+        Me.Label5.Text = "إجمالي العمولة"
         '
         'Label9
         '
@@ -304,12 +304,12 @@ Partial Class Form240
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "الإجمالي قبل الخصم"
         Me.Column18.Name = "Column18"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الخصم"
         Me.Column23.Name = "Column23"
         '
         'Column26
@@ -359,27 +359,27 @@ Partial Class Form240
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "الحساب المقابل"
         Me.Column7.Name = "Column7"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "مركز الكلفة"
         Me.Column9.Name = "Column9"
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "الفرع"
         Me.Column2.Name = "Column2"
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "المستودع"
         Me.Column12.Name = "Column12"
         '
         'Column24
         '
-        Me.Column24.HeaderText = ""
+        Me.Column24.HeaderText = "رمز نوع الفاتورة"
         Me.Column24.Name = "Column24"
         '
         'DataGridView1
@@ -394,17 +394,17 @@ Partial Class Form240
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = ""
+        Me.DataGridViewTextBoxColumn20.HeaderText = "طريقة الدفع"
         Me.DataGridViewTextBoxColumn20.Name = "Column20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = ""
+        Me.DataGridViewTextBoxColumn21.HeaderText = "الحساب"
         Me.DataGridViewTextBoxColumn21.Name = "Column21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = ""
+        Me.DataGridViewTextBoxColumn22.HeaderText = "المبلغ"
         Me.DataGridViewTextBoxColumn22.Name = "Column22"
         '
         'ProgressBar1
