@@ -168,6 +168,22 @@ Partial Public Class Form3
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         Label20_Click(sender, e)
     End Sub
+
+    ''' <summary>
+    ''' The main menu's delete, save-edits and add-account items act as the labels they are enabled
+    ''' and disabled with: Label24 (delete), Label25 (save edits) and Label41 (new account).
+    ''' </summary>
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Label24_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        Label25_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Label41_Click(sender, e)
+    End Sub
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Dim myCol As Integer = DataGrid1.CurrentCell.ColumnNumber
         Dim myrow As Integer = DataGrid1.CurrentCell.RowNumber

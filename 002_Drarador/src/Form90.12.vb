@@ -578,4 +578,29 @@ Partial Public Class Form90
         Label26_Click(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' The main menu's items likewise act as the labels they are enabled and disabled with: save
+    ''' (Label21), delete (Label24), save edits (Label25), cancel to a new voucher (Label26) and the
+    ''' new account of the lookup panel (Label41).
+    ''' </summary>
+    Private Sub MenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+        Label21_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Label24_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        Label25_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+        Label26_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Label41_Click(sender, e)
+    End Sub
+
 End Class
