@@ -629,4 +629,31 @@ Private Sub ToolStripMenuItem20_Click(ByVal sender As Object, ByVal e As EventAr
         Call Refdata()
     End Sub
 
+    ''' <summary>
+    ''' The line menu's insert-before, insert-after and delete-line items, as in Form103.
+    ''' </summary>
+    Private Sub ToolStripMenuItem15_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click
+        ' CurrentRow is Nothing when no row is selected, and this then throws with no handler.
+        uu = DataGridView1.CurrentRow.Index
+        ' Inserting at the current index puts the blank row above it. Rows are renumbered
+        ' because positions shift; this form has no row colouring.
+        DataGridView1.Rows.Insert(uu)
+        Call AutoNumberDataGridRows(Me.DataGridView1)
+    End Sub
+
+    Private Sub ToolStripMenuItem16_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem16.Click
+        uu = DataGridView1.CurrentRow.Index
+        ' Inserts below the current row. This throws when the current row is the new-row
+        ' placeholder, since no row may follow it.
+        DataGridView1.Rows.Insert(uu + 1)
+        Call AutoNumberDataGridRows(Me.DataGridView1)
+    End Sub
+
+    Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem17.Click
+        uu = DataGridView1.CurrentRow.Index
+        ' Removing the uncommitted new row throws.
+        DataGridView1.Rows.RemoveAt(uu)
+        Call AutoNumberDataGridRows(Me.DataGridView1)
+    End Sub
+
 End Class

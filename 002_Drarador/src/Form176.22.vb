@@ -675,4 +675,34 @@ Partial Public Class Form176
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The line menu's insert-before, insert-after and delete-line items, as in Form103.
+    ''' </summary>
+    Private Sub ToolStripMenuItem15_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click
+        ' CurrentRow is Nothing when no row is selected, and this then throws with no handler.
+        uu = DataGridView1.CurrentRow.Index
+        ' Inserting at the current index puts the blank row above it. Rows are recoloured and
+        ' renumbered because positions shift.
+        DataGridView1.Rows.Insert(uu)
+        Call Coloring_rows_DataGridView(Me.DataGridView1)
+        Call AutoNumberDataGridRows(Me.DataGridView1)
+    End Sub
+
+    Private Sub ToolStripMenuItem16_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem16.Click
+        uu = DataGridView1.CurrentRow.Index
+        ' Inserts below the current row. This throws when the current row is the new-row
+        ' placeholder, since no row may follow it.
+        DataGridView1.Rows.Insert(uu + 1)
+        Call Coloring_rows_DataGridView(Me.DataGridView1)
+        Call AutoNumberDataGridRows(Me.DataGridView1)
+    End Sub
+
+    Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem17.Click
+        uu = DataGridView1.CurrentRow.Index
+        ' Removing the uncommitted new row throws.
+        DataGridView1.Rows.RemoveAt(uu)
+        Call Coloring_rows_DataGridView(Me.DataGridView1)
+        Call AutoNumberDataGridRows(Me.DataGridView1)
+    End Sub
+
 End Class
