@@ -560,6 +560,8 @@ Partial Public Class Form1
             ComboBox7.Text = "SAR"
         ElseIf ComboBox3.Text = "ريال قطري" Then
             ComboBox7.Text = "QAR"
+        ElseIf ComboBox3.Text = "ريال عماني" Then
+            ComboBox7.Text = "OMR"
         ElseIf ComboBox3.Text = "دينار كويتي" Then
             ComboBox7.Text = "KWD"
         ElseIf ComboBox3.Text = "دينار أردني" Then
@@ -587,6 +589,8 @@ Partial Public Class Form1
             ComboBox3.Text = "ريال سعودي"
         ElseIf ComboBox7.Text = "QAR" Then
             ComboBox3.Text = "ريال قطري"
+        ElseIf ComboBox7.Text = "OMR" Then
+            ComboBox3.Text = "ريال عماني"
         ElseIf ComboBox7.Text = "KWD" Then
             ComboBox3.Text = "دينار كويتي"
         ElseIf ComboBox7.Text = "JOD" Then
