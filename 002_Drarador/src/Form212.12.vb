@@ -483,16 +483,17 @@ Partial Public Class Form212
                 ' is written before any delete runs, so it stays even if the deletes that follow
                 ' fail.
                 Call Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "سند قيد", "Journal voucher", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "", "", TextBox1.Text.Trim(), "", TextBox1.Text.Trim(), "", "", "", "", "") 'استعلام  
-                ' Each of the three deletes uses its own connection, with no shared transaction.
+                ' Each of the four deletes uses its own connection, with no shared transaction.
                 ' Each helper shows and swallows its own error, so a failure in one leaves the
                 ' rows already removed gone and still runs the later deletes. Such a failure never
                 ' reaches the outer Catch.
                 delet_record("user_gaid", TextBox1.Text.Trim())
-                ' basics and basics1 go through delet_record1 and user_gaid through delet_record.
+                ' basics, basics1 and basics2 go through delet_record1 and user_gaid through delet_record.
                 ' Both match uname against the same trimmed TextBox1 text used in the log call.
                 delet_record1("basics", TextBox1.Text.Trim())
                 delet_record1("basics1", TextBox1.Text.Trim())
-                ' Runs ToolStripButton1's click handler only after all three deletes have been
+                delet_record1("basics2", TextBox1.Text.Trim())
+                ' Runs ToolStripButton1's click handler only after all four deletes have been
                 ' attempted, passing on the same sender and e.
                 ToolStripButton1_Click(sender, e)
             End If

@@ -1,0 +1,66 @@
+Imports System.Data.SqlClient
+
+' Sweep of the start, company files, users and options notes (G1): the jobs mended, each driven from Form1.
+<Collection("program")>
+Public Class SweepStartOptionsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' New database panel (File > New database): the Omani rial picked by its code or by its name fills the other box
+    ' (OMR had no branch in either handler, so the box kept the previous currency).
+    <Fact>
+    Public Sub TheOmaniRialFillsTheOtherCurrencyBox()
+        Dim f = program.MainForm()
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0102")
+                f.ComboBox7.SelectedItem = "AED"
+                f.ComboBox7.SelectedItem = "OMR"
+                Assert.Equal("ريال عماني", f.ComboBox3.Text)
+                f.ComboBox3.SelectedItem = "درهم اماراتي"
+                f.ComboBox3.SelectedItem = "ريال عماني"
+                Assert.Equal("OMR", f.ComboBox7.Text)
+            Finally
+                ProgramFixture.LogIn(f, ProgramFixture.User, ProgramFixture.Password)
+            End Try
+        End Using
+        Assert.Equal(ProgramFixture.Company, data_base_name)
+    End Sub
+
+    ' Users and permissions (Form212): a deleted user leaves no settings row in basics2, which the save of a new user
+    ' of that name adds again (the delete took user_gaid, basics and basics1 only).
+    <Fact>
+    Public Sub ADeletedUserLeavesNoSettingsRow()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem1303")
+                Application.DoEvents()
+                Dim u = Application.OpenForms.OfType(Of Form212)().Single()
+                u.ToolStripButton1.PerformClick()
+                u.TextBox1.Text = "SwDeleted" : u.TextBox2.Text = "4321" : u.TextBox3.Text = "4321"
+                u.ToolStripButton2.PerformClick()
+                Assert.Single(Rows("select * from basics2 where uname = 'SwDeleted'"))
+                Dim item = u.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text.Trim = "SwDeleted")
+                item.Selected = True
+                Application.DoEvents()
+                Assert.Equal("SwDeleted", u.TextBox1.Text.Trim)
+                u.ToolStripButton3.PerformClick()
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+        Assert.Empty(Rows("select * from user_gaid where uname = 'SwDeleted'"))
+        Assert.Empty(Rows("select * from basics2 where uname = 'SwDeleted'"))
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+End Class
