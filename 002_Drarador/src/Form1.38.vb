@@ -944,11 +944,11 @@ Partial Public Class Form1
             update_record15("basics", "bas16", "0")
             update_record15("basics1", "bas548", "1")
             ' And those the quote, the order (Form167, Form143) and the purchase invoice and return (Form115, Form241) read, as Form72's save writes them from
-            ' its untouched boxes: unchecked boxes "0" (CheckBox101's bas1 and CheckBox9's bas10 too), empty width boxes their
+            ' its untouched boxes: unchecked boxes "0" (CheckBox101's bas1, CheckBox9's bas10 and CheckBox8's bas138, which the transfer (Form66) reads, too), empty width boxes their
             ' "10"/"0"/"" fallback, the headings of TextBox135/134/131 and the fallbacks of TextBox46/47,
             ' RadioButton17 (bas13 "1"), RadioButton57 (bas336 "1"), RadioButton59 and RadioButton62
             ' (bas338, bas348 "0").
-            For Each s In "bas1 bas10 bas14 bas17 bas18 bas19 bas20 bas51 bas52 bas257 bas259 bas260 bas261 bas264 bas265 bas270 bas271 bas272 bas273 bas280 bas281 bas282 bas283 bas284 bas285 bas286 bas287 bas288 bas289 bas290".Split(" "c) : update_record15("basics", s, "0") : Next
+            For Each s In "bas1 bas10 bas14 bas17 bas138 bas18 bas19 bas20 bas51 bas52 bas257 bas259 bas260 bas261 bas264 bas265 bas270 bas271 bas272 bas273 bas280 bas281 bas282 bas283 bas284 bas285 bas286 bas287 bas288 bas289 bas290".Split(" "c) : update_record15("basics", s, "0") : Next
             For Each s In "bas43 bas50 bas56 bas57 bas267 bas268 bas269 bas276 bas278".Split(" "c) : update_record15("basics", s, "10") : Next
             For Each s In "bas53 bas54 bas55 bas58 bas274 bas275 bas277 bas279".Split(" "c) : update_record15("basics", s, "") : Next
             update_record15("basics", "bas13", "1") : update_record15("basics", "bas59", "البيان") : update_record15("basics", "bas60", "القياس")
