@@ -260,7 +260,7 @@ Public Class Form141
             kk15 = data_set15.Tables(0).Rows.Count - 1
             ' All rows are added in one call before the fill, so grid row F lines up with data row
             ' F.
-            DataGridView1.Rows.Add(kk15 + 1)
+            If kk15 >= 0 Then DataGridView1.Rows.Add(kk15 + 1)
             For F = 0 To kk15
                 data_row15 = data_set15.Tables(0).Rows(F)
                 DataGridView1.Rows(F).Cells("Column1").Value = (data_row15.Item("bshow1"))

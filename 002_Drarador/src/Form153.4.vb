@@ -447,7 +447,7 @@ w2:
 
             ' Rows are added up front so cells can be set by index. Rows left unset stay blank and
             ' are removed further down.
-            DataGridView1.Rows.Add(kk4 + 1)
+            If kk4 >= 0 Then DataGridView1.Rows.Add(kk4 + 1)
             For io = 0 To kk4
                 data_row4 = data_set4.Tables(0).Rows(io)
 
