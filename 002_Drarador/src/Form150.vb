@@ -219,6 +219,7 @@ Public Class Form150
         ' ert is the Arabic name of the last selected record, so every row with that name is
         ' deleted.
         delet_record90("drarador029", "taa01", ert)
+        lod_view()
     End Sub
     Sub delet_record90(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         oCmd = New SqlCommand
