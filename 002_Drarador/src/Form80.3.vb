@@ -218,7 +218,7 @@ Partial Public Class Form80
             End If
 
             ' InstalledInputLanguages(1) is taken only when a second input language is installed.
-            If bas11 = 0 Then
+            If bas11 = "0" Then
                 InputLanguage.CurrentInputLanguage =
     InputLanguage.InstalledInputLanguages(0)
 
