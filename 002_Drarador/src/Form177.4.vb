@@ -319,11 +319,11 @@ Partial Public Class Form177
                 Label7.Visible = True
                 Label3.Visible = True
             End If
-            If bas543 = 0 Then
+            If bas543 = "0" Then
                 ' Index 1 needs at least two installed input languages; otherwise this throws into
                 ' the outer Catch and skips the remaining column settings.
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
-            ElseIf bas543 = 1 Then
+            ElseIf bas543 = "1" Then
                 InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
             End If
             ' Zero starts a new invoice; a positive number loads that saved invoice through the

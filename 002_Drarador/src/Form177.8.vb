@@ -84,7 +84,7 @@ Partial Public Class Form177
                 ' A nonzero tajahl skips the confirmation prompt; Button8 sets it to 1 before
                 ' calling the save, since the user has already confirmed there.
                 If tajahl = 0 Then
-                    If bas540 = 1 Then
+                    If bas540 = "1" Then
                         If MessageBox.Show("هل تريد حفظ الفاتورة ", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> DialogResult.OK Then Exit Sub
                     End If
                 End If
@@ -92,15 +92,15 @@ Partial Public Class Form177
                 ' The preview reads the grid and header controls, so it runs here, after the save
                 ' and while they still hold this invoice. 1 opens the preview, 2 the split button,
                 ' and any other value prints nothing.
-                If bas549 = 1 Then
+                If bas549 = "1" Then
                     ToolStripButton10_Click(sender, e)
-                ElseIf bas549 = 2 Then
+                ElseIf bas549 = "2" Then
                     ToolStripSplitButton3_ButtonClick(sender, e)
                 End If
 
                 ToolStripButton1_Click(sender, e)
 
-                If bas540 = 1 Then
+                If bas540 = "1" Then
                     ProgressBar1.Value = 100
                     MsgBox("تمت عملية الحفظ بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                 End If
@@ -110,7 +110,7 @@ Partial Public Class Form177
                 ' clos1 are reset.
                 If uc45 = 1 Then
                     If tajahl = 0 Then
-                        If bas540 = 1 Then
+                        If bas540 = "1" Then
                             ' "1" and "3" ask in Arabic and "2" in English; any other value edits
                             ' without asking.
                             If close_lan = "1" Or close_lan = "3" Then
@@ -127,13 +127,13 @@ Partial Public Class Form177
                     tajahl = 0
                     dkyf = 0
 
-                    If bas540 = 1 Then
+                    If bas540 = "1" Then
                         ProgressBar1.Value = 100
                         MsgBox("تمت عملية التعديل بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     End If
-                    If bas549 = 1 Then
+                    If bas549 = "1" Then
                         ToolStripButton10_Click(sender, e)
-                    ElseIf bas549 = 2 Then
+                    ElseIf bas549 = "2" Then
                         ToolStripSplitButton3_ButtonClick(sender, e)
                     End If
 
