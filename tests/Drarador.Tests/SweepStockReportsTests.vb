@@ -60,6 +60,7 @@ Public Class SweepStockReportsTests
     <Fact>
     Public Sub TheOpeningGoodsInvoiceOpensWithTheInputLanguageUnset()
         Dim f = program.MainForm()
+        If Rows("select * from stores1").Count = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
         Dim saved = {bas11, mony, m_fm}
         bas11 = "" : mony = If(mony = "", "S4 رأس مال -9401", mony) : m_fm = If(m_fm = "", "S4 بضاعة -9402", m_fm)
         Try
