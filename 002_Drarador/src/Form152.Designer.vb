@@ -490,6 +490,7 @@ Partial Public Class Form152
         Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader4})
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
+        Me.ListView1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView1.Location = New System.Drawing.Point(8, 450)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.Size = New System.Drawing.Size(450, 150)
@@ -515,6 +516,7 @@ Partial Public Class Form152
         Me.ListView2.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader3, Me.ColumnHeader5, Me.ColumnHeader6})
         Me.ListView2.FullRowSelect = True
         Me.ListView2.HideSelection = False
+        Me.ListView2.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView2.Location = New System.Drawing.Point(464, 450)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(450, 150)
@@ -540,6 +542,7 @@ Partial Public Class Form152
         Me.ListView3.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9})
         Me.ListView3.FullRowSelect = True
         Me.ListView3.HideSelection = False
+        Me.ListView3.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView3.Location = New System.Drawing.Point(8, 606)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.Size = New System.Drawing.Size(450, 150)
@@ -565,6 +568,7 @@ Partial Public Class Form152
         Me.ListView5.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15})
         Me.ListView5.FullRowSelect = True
         Me.ListView5.HideSelection = False
+        Me.ListView5.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView5.Location = New System.Drawing.Point(464, 606)
         Me.ListView5.Name = "ListView5"
         Me.ListView5.Size = New System.Drawing.Size(450, 150)
@@ -590,6 +594,7 @@ Partial Public Class Form152
         Me.ListView4.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12})
         Me.ListView4.FullRowSelect = True
         Me.ListView4.HideSelection = False
+        Me.ListView4.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView4.Location = New System.Drawing.Point(8, 762)
         Me.ListView4.Name = "ListView4"
         Me.ListView4.Size = New System.Drawing.Size(450, 150)
@@ -615,6 +620,7 @@ Partial Public Class Form152
         Me.ListView6.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader21, Me.ColumnHeader20, Me.ColumnHeader23, Me.ColumnHeader22, Me.ColumnHeader24})
         Me.ListView6.FullRowSelect = True
         Me.ListView6.HideSelection = False
+        Me.ListView6.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView6.Location = New System.Drawing.Point(464, 762)
         Me.ListView6.Name = "ListView6"
         Me.ListView6.Size = New System.Drawing.Size(450, 150)

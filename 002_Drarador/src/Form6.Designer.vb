@@ -865,6 +865,7 @@ Partial Class Form6
         '
         'Label37
         '
+        Me.Label37.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Label37.Location = New System.Drawing.Point(668, 506)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
