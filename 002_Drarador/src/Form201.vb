@@ -131,9 +131,10 @@ Public Class Form201
                 Exit Sub
             End If
 
+            ' The card stores the mobile as Val() gives it (no leading 0), so it is matched the same way.
             strSQL2 = "select * from libraa08 where taa05 = @name1 "
             data_adapter2 = New SqlDataAdapter(strSQL2, csUD)
-            data_adapter2.SelectCommand.Parameters.AddWithValue("@name1", name1)
+            data_adapter2.SelectCommand.Parameters.AddWithValue("@name1", Val(name1) & "")
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
