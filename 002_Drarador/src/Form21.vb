@@ -180,6 +180,7 @@ Public Class Form21
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         ' Templates are matched by their text, so every row whose taa02 equals utxt is deleted.
         delet_record90("libraa11", "taa02", utxt)
+        lod_view()
     End Sub
 
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
