@@ -433,9 +433,9 @@ Public Class Form210
 
 
             ' Matches the text anywhere in name (taa06), company (taa07) or mobile (taa09). This
-            ' query uses neither the date pickers nor the taa24 condition. Passing the text as a
-            ' parameter keeps characters like ' from breaking the query.
-            strSQL1 = "select * from drarador45 where taa06 like '%' + @dd + '%' or taa07 like '%' + @dd + '%' or taa09 like '%' + @dd + '%' order by taa04,taa03"
+            ' query does not use the date pickers. Passing the text as a parameter keeps
+            ' characters like ' from breaking the query.
+            strSQL1 = "select * from drarador45 where (taa06 like '%' + @dd + '%' or taa07 like '%' + @dd + '%' or taa09 like '%' + @dd + '%') and taa24='1' order by taa04,taa03"
             data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@dd", dd)
             data_set1 = New DataSet
