@@ -780,6 +780,7 @@ Partial Public Class Form152
         Me.ComboBoxEx2.Name = "ComboBoxEx2"
         Me.ComboBoxEx2.Size = New System.Drawing.Size(150, 21)
         Me.ComboBoxEx2.TabIndex = 27
+        Me.ComboBoxEx2.Text = "عرض الكل"
         '
         'ComboItem1
         '
