@@ -1,0 +1,130 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+' Sweep of the real-estate, maintenance and CRM screens: lease renewal reminders, the membership points lookup, the
+' SMS templates, the maintenance contract search and the support dashboard, each driven from Form1 as a user does.
+<Collection("program")>
+Public Class SweepRealEstateCrmTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Lease contracts (Form5) with a month's reminder: the one ending in ten days is listed for renewal in Form108
+    ' and opens in Form110 on a double-click, the one ending in two years is not listed (the reminder date was never
+    ' stored, so every contract was listed, and the kind Form108 opens by was empty).
+    <Fact>
+    Public Sub ALeaseIsListedForRenewalByItsReminderDate()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim k = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                        For Each lease In {"SwLease Near:10", "SwLease Far:730"}
+                            k.ComboBox1.Text = "SwOwner" : k.ComboBox2.Text = lease.Split(":"c)(0) : k.TextBox5.Text = "5000"
+                            k.DateTimePicker1.Value = Today : k.DateTimePicker4.Value = Today.AddDays(CInt(lease.Split(":"c)(1)))
+                            k.ComboBox10.SelectedItem = "قبل شهر"
+                            k.ToolStripButton2.PerformClick()
+                        Next
+                        Dim r = CType(Opened("Form108", Sub() ProgramFixture.ClickMenu(f, "ButtonItem25")), Form108)
+                        Dim listed = r.ListView1.Items.Cast(Of ListViewItem)().Where(Function(x) x.SubItems(3).Text.StartsWith("SwLease")).ToList()
+                        Assert.Equal({"SwLease Near"}, listed.Select(Function(x) x.SubItems(3).Text))
+                        listed(0).Selected = True
+                        Dim c = CType(Opened("Form110", Sub() Raise(r.ListView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))), Form110)
+                        Assert.Equal("SwLease Near", c.ComboBox2.Text)
+                    End Sub)
+    End Sub
+
+    ' A membership card (Form198) is found in the points statement (Form201) by its mobile typed with the leading 0.
+    <Fact>
+    Public Sub TheMembershipPointsFindAMemberByTheMobileAsTyped()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim m = CType(Opened("Form198", Sub() ProgramFixture.ClickMenu(f, "ButtonItem99")), Form198)
+                        m.TextBox1.Text = "SwMember" : m.TextBox31.Text = "0509241357"
+                        m.ToolStripButton2.PerformClick()
+                        Dim p = CType(Opened("Form201", Sub() ProgramFixture.ClickMenu(f, "ButtonItem75")), Form201)
+                        p.TextBox1.Text = "0509241357"
+                        Assert.Equal("SwMember", p.Label2.Text)
+                    End Sub)
+    End Sub
+
+    ' SMS templates (Form21, from the address book's SMS screen): a deleted template leaves the list.
+    <Fact>
+    Public Sub ADeletedSmsTemplateLeavesTheList()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form138", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0204")), Form138)
+                        Dim s = CType(Opened("Form139", Sub() a.ToolStripButton5.PerformClick()), Form139)
+                        Dim t = CType(Opened("Form21", Sub() s.ToolStripButton3.PerformClick()), Form21)
+                        t.ToolStripButton1.PerformClick()
+                        t.TextBox1.Text = "SwTemplate gone"
+                        t.ToolStripButton2.PerformClick()
+                        t.ListView1.Items.Cast(Of ListViewItem)().Single(Function(x) x.SubItems(1).Text = "SwTemplate gone").Selected = True
+                        t.ToolStripButton3.PerformClick()
+                        Assert.DoesNotContain("SwTemplate gone", t.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(1).Text))
+                    End Sub)
+    End Sub
+
+    ' A maintenance contract card (Form209) with one staff line is listed once by the text search of Form210.
+    <Fact>
+    Public Sub TheMaintenanceSearchListsAContractOnce()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim s = CType(Opened("Form210", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4")), Form210)
+                        Dim c = CType(Opened("Form209", Sub() Raise(s.DataGridView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))), Form209)
+                        c.ToolStripButton1.PerformClick()
+                        c.TextBox1.Text = "SwPerson" : c.TextBox2.Text = "SwMaintCo" : c.ComboBox3.Text = "KSA" : c.ComboBox4.Text = "Jeddah"
+                        c.DataGridView1.Rows(0).Cells("Column2").Value = "SwEngineer"
+                        c.ToolStripButton2.PerformClick()
+                        c.Close()
+                        s.TextBox1.Text = "SwMaintCo"
+                        Dim found = s.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(x) CStr(x.Cells("Column6").Value) = "SwMaintCo").ToList()
+                        Assert.Equal({"SwPerson"}, found.Select(Function(x) CStr(x.Cells("Column5").Value)))
+                    End Sub)
+    End Sub
+
+    ' Support dashboard (Form152): as it opens, its list button lists the saved calls (the request-type filter was
+    ' empty, so it looked for calls of type "").
+    <Fact>
+    Public Sub TheSupportDashboardListsTheCallsAsOpened()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim s = CType(Opened("Form152", Sub() ProgramFixture.ClickMenu(f, "ButtonItem117")), Form152)
+                        Dim c = CType(Opened("Form151", Sub() s.BubbleButton5.PerformClick()), Form151)
+                        c.ToolStripButton1.PerformClick()
+                        c.TextBox1.Text = "SwCaller" : c.TextBox2.Text = "SwCallerCo"
+                        c.TextBox7.Text = "0509241358" : c.ComboBox2.Text = ProgramFixture.User
+                        c.ToolStripButton2.PerformClick()
+                        c.Close()
+                        s.ButtonX1.PerformClick()
+                        Assert.Contains(s.ListView1.Items.Cast(Of ListViewItem)(), Function(x) x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Any(Function(y) y.Text = "SwCallerCo"))
+                    End Sub)
+    End Sub
+
+    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Application.DoEvents()
+    End Sub
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' The form of that type name that the action opens.
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
