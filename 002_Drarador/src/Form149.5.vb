@@ -3,7 +3,7 @@ Imports System.Globalization
 Partial Public Class Form149
     Inherits System.Windows.Forms.Form
 
-    Dim StartDate
+    Dim StartDate As Object = #10/31/1883#
 
     Private Sub DateTimePicker3_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker3.ValueChanged
         Try
