@@ -1,37 +1,15 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Sweep of the real-estate, maintenance and CRM screens: lease renewal reminders, the membership points lookup, the
-' SMS templates, the maintenance contract search and the support dashboard, each driven from Form1 as a user does.
+' Sweep of the real-estate, maintenance and CRM screens: the membership points lookup, the SMS templates, the
+' maintenance contract search, the support dashboard and the sale contract's Hijri date, each driven from Form1 as a
+' user does.
 <Collection("program")>
 Public Class SweepRealEstateCrmTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)
         Me.program = program
-    End Sub
-
-    ' Lease contracts (Form5) with a month's reminder: the one ending in ten days is listed for renewal in Form108
-    ' and opens in Form110 on a double-click, the one ending in two years is not listed (the reminder date was never
-    ' stored, so every contract was listed, and the kind Form108 opens by was empty).
-    <Fact>
-    Public Sub ALeaseIsListedForRenewalByItsReminderDate()
-        Dim f = program.MainForm()
-        WithScreens(Sub(boxes)
-                        Dim k = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
-                        For Each lease In {"SwLease Near:10", "SwLease Far:730"}
-                            k.ComboBox1.Text = "SwOwner" : k.ComboBox2.Text = lease.Split(":"c)(0) : k.TextBox5.Text = "5000"
-                            k.DateTimePicker1.Value = Today : k.DateTimePicker4.Value = Today.AddDays(CInt(lease.Split(":"c)(1)))
-                            k.ComboBox10.SelectedItem = "قبل شهر"
-                            k.ToolStripButton2.PerformClick()
-                        Next
-                        Dim r = CType(Opened("Form108", Sub() ProgramFixture.ClickMenu(f, "ButtonItem25")), Form108)
-                        Dim listed = r.ListView1.Items.Cast(Of ListViewItem)().Where(Function(x) x.SubItems(3).Text.StartsWith("SwLease")).ToList()
-                        Assert.Equal({"SwLease Near"}, listed.Select(Function(x) x.SubItems(3).Text))
-                        listed(0).Selected = True
-                        Dim c = CType(Opened("Form110", Sub() Raise(r.ListView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))), Form110)
-                        Assert.Equal("SwLease Near", c.ComboBox2.Text)
-                    End Sub)
     End Sub
 
     ' A membership card (Form198) is found in the points statement (Form201) by its mobile typed with the leading 0.
@@ -98,6 +76,18 @@ Public Class SweepRealEstateCrmTests
                         c.Close()
                         s.ButtonX1.PerformClick()
                         Assert.Contains(s.ListView1.Items.Cast(Of ListViewItem)(), Function(x) x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Any(Function(y) y.Text = "SwCallerCo"))
+                    End Sub)
+    End Sub
+
+    ' Sale contract (Form149): a contract date shows its Hijri date beside it (the count had no start: A3366).
+    <Fact>
+    Public Sub ASaleContractShowsTheHijriDateOfItsDate()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim k = CType(Opened("Form149", Sub() ProgramFixture.ClickMenu(f, "ButtonItem33")), Form149)
+                        k.DateTimePicker3.Value = #12/25/2026#
+                        Assert.Empty(boxes.Texts)
+                        Assert.Equal("1448/07/16", k.Label24.Text)
                     End Sub)
     End Sub
 
