@@ -184,13 +184,13 @@ Partial Public Class Form120
                 ' lode_rep keeps its previous value.
                 If close_lan = "1" Or close_lan = "3" Then
                     If bas679 = "1" Then
-                        If bas139 = 0 Then
+                        If bas139 <> "1" Then
                             lode_rep = "Report311.rdlc"
                         ElseIf bas139 = 1 Then
                             lode_rep = "Report344.rdlc"
                         End If
                     Else
-                        If bas139 = 0 Then
+                        If bas139 <> "1" Then
                             lode_rep = "Report150.rdlc"
                         ElseIf bas139 = 1 Then
                             lode_rep = "Report151.rdlc"
@@ -198,7 +198,7 @@ Partial Public Class Form120
                     End If
 
                 ElseIf close_lan = "2" Then
-                    If bas139 = 0 Then
+                    If bas139 <> "1" Then
                         lode_rep = "Report183.rdlc"
                     ElseIf bas139 = 1 Then
                         lode_rep = "Report151.rdlc"
@@ -392,7 +392,7 @@ Partial Public Class Form120
             ' Any cost center not yet in mklfa with mklfa8 = 1 is registered before the voucher is
             ' saved: the single ComboBox19 entry when bas139 is 0, or each non-blank Column14
             ' entry when it is 1.
-            If bas139 = 0 Then
+            If bas139 <> "1" Then
                 strSQL2 = "select * from mklfa where mklfa2 = @mklfa2 and mklfa8 =1"
                 data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                 data_adapter2.SelectCommand.Parameters.AddWithValue("@mklfa2", Me.ComboBox19.Text.Trim)

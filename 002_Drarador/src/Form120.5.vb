@@ -178,7 +178,7 @@ Partial Public Class Form120
 
                 ' bas139 = 0 checks the single cost centre in ComboBox19. bas139 = 1 checks
                 ' Column14 on each row and skips blank cells.
-                If bas139 = 0 Then
+                If bas139 <> "1" Then
                     strSQL2 = "select * from mklfa where mklfa2 = @mklfa2 and mklfa8 =1"
                     data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                     data_adapter2.SelectCommand.Parameters.AddWithValue("@mklfa2", ComboBox19.Text.Trim)
@@ -283,7 +283,7 @@ Partial Public Class Form120
                     End If
                 End If
 
-                If bas139 = 0 Then
+                If bas139 <> "1" Then
                     strSQL2 = "select * from mklfa where mklfa2 = @mklfa2 and mklfa8 =1"
                     data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                     data_adapter2.SelectCommand.Parameters.AddWithValue("@mklfa2", ComboBox19.Text.Trim)

@@ -160,7 +160,7 @@ Partial Public Class Form120
                 ' When bas139 is 0, one cost centre from ComboBox19 covers the whole voucher. When
                 ' it is 1, each row's Column14 is used. A code with no row where mklfa8 = 1 is
                 ' created through mklfa before the voucher is saved.
-                If bas139 = 0 Then
+                If bas139 <> "1" Then
                     strSQL2 = "select * from mklfa where mklfa2 = @mklfa2 and mklfa8 =1"
                     data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                     data_adapter2.SelectCommand.Parameters.AddWithValue("@mklfa2", ComboBox19.Text.Trim)
@@ -249,7 +249,7 @@ Partial Public Class Form120
                             End If
                             ' This block mirrors the cost-centre step of the insert path. Keep the
                             ' two in step.
-                            If bas139 = 0 Then
+                            If bas139 <> "1" Then
                                 strSQL2 = "select * from mklfa where mklfa2 = @mklfa2 and mklfa8 =1"
                                 data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                                 data_adapter2.SelectCommand.Parameters.AddWithValue("@mklfa2", ComboBox19.Text.Trim)

@@ -146,7 +146,7 @@ Partial Public Class Form120
 
                     ' When bas139 is 0, every line uses the header cost centres. When it is 1,
                     ' each line uses its own Column14 and Column6.
-                    If bas139 = 0 Then
+                    If bas139 <> "1" Then
                         cccx = ComboBox19.Text.Trim
                         dddx = ComboBox29.Text.Trim
                     ElseIf bas139 = 1 Then

@@ -114,7 +114,7 @@ Partial Public Class Form120
                     End If
                     ' bas139 = 0 takes the department and kind from the header combos, and 1 takes
                     ' them from this row. Any other value leaves both unassigned.
-                    If bas139 = 0 Then
+                    If bas139 <> "1" Then
                         dept = ComboBox19.Text.Trim
                         kind = ComboBox29.Text.Trim
                     ElseIf bas139 = 1 Then
