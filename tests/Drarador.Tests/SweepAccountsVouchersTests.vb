@@ -1,0 +1,83 @@
+Imports System.Data.SqlClient
+
+' Jobs of the accounts and vouchers screens mended in the sweep of the tried-notes, each driven from Form1's menus.
+<Collection("program")>
+Public Class SweepAccountsVouchersTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Vouchers > journal entry (Form120) on a new company's user, whose cost-centre switch bas139 stays empty until the
+    ' voucher options (Form109) are saved: the voucher is saved (R1218, conversion from "" to Double, before).
+    <Fact>
+    Public Sub AJournalVoucherIsSavedBeforeTheVoucherOptions()
+        Dim f = program.MainForm()
+        Dim was = bas139
+        bas139 = ""
+        Try
+            WithScreens(Sub(boxes)
+                            For Each a In {"2301:S2 صندوق", "2302:S2 رأس المال"}
+                                If Rows("select * from treetable where anumber = '" & a.Split(":"c)(0) & "'").Count = 0 Then
+                                    Dim tree = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                    tree.ToolStripButton1.PerformClick()
+                                    tree.TextBox1.Text = a.Split(":"c)(0) : tree.TextBox2.Text = a.Split(":"c)(1) : tree.ComboBox1.Text = "ميزانية"
+                                    tree.RadioButton6.Checked = True
+                                    tree.ToolStripButton2.PerformClick()
+                                    tree.Close()
+                                End If
+                            Next
+                            Dim voucher = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
+                            Edit(voucher.DataGridView1, 0, "Column8", "2301")
+                            Edit(voucher.DataGridView1, 0, "Column2", "40")
+                            Edit(voucher.DataGridView1, 1, "Column8", "2302")
+                            Edit(voucher.DataGridView1, 1, "Column1", "40")
+                            voucher.TextBox1.Text = "S2 قيد"
+                            boxes.Texts.Clear()
+                            voucher.ToolStripButton2.PerformClick()
+                            Application.DoEvents()
+                            Assert.True(Rows("select * from bond1 where bnote = N'S2 قيد'").Count = 2, String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            bas139 = was
+        End Try
+    End Sub
+
+    ''' <summary>Types the text into the grid's cell, as a user does.</summary>
+    Private Shared Sub Edit(g As DataGridView, row As Integer, column As String, text As String)
+        g.CurrentCell = g.Rows(row).Cells(column)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' The form of that type name that the action opens.
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
