@@ -109,7 +109,7 @@ Partial Public Class Form116
                 ' An empty ComboBox6 is treated like the show-all choice, so no daily7 restriction
                 ' is added.
                 If ComboBox6.Text = "عرض الكل" Or ComboBox6.Text = "" Then
-                    If ComboBox1.Text = "عرض الكل" And ComboBox7.Text = "عرض الكل" Then
+                    If (ComboBox1.Text = "عرض الكل" Or ComboBox1.Text = "View all") And ComboBox7.Text = "عرض الكل" Then
                         If RadioButton1.Checked = True Then
 
 
@@ -151,7 +151,7 @@ Partial Public Class Form116
 
                         End If
 
-                    ElseIf ComboBox1.Text = "عرض الكل" And ComboBox7.Text <> "عرض الكل" Then
+                    ElseIf (ComboBox1.Text = "عرض الكل" Or ComboBox1.Text = "View all") And ComboBox7.Text <> "عرض الكل" Then
 
                         If RadioButton1.Checked = True Then
 
