@@ -17,31 +17,59 @@ Public Class SweepAccountsVouchersTests
         Dim was = bas139
         bas139 = ""
         Try
-            WithScreens(Sub(boxes)
-                            For Each a In {"2301:S2 صندوق", "2302:S2 رأس المال"}
-                                If Rows("select * from treetable where anumber = '" & a.Split(":"c)(0) & "'").Count = 0 Then
-                                    Dim tree = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
-                                    tree.ToolStripButton1.PerformClick()
-                                    tree.TextBox1.Text = a.Split(":"c)(0) : tree.TextBox2.Text = a.Split(":"c)(1) : tree.ComboBox1.Text = "ميزانية"
-                                    tree.RadioButton6.Checked = True
-                                    tree.ToolStripButton2.PerformClick()
-                                    tree.Close()
-                                End If
-                            Next
-                            Dim voucher = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
-                            Edit(voucher.DataGridView1, 0, "Column8", "2301")
-                            Edit(voucher.DataGridView1, 0, "Column2", "40")
-                            Edit(voucher.DataGridView1, 1, "Column8", "2302")
-                            Edit(voucher.DataGridView1, 1, "Column1", "40")
-                            voucher.TextBox1.Text = "S2 قيد"
-                            boxes.Texts.Clear()
-                            voucher.ToolStripButton2.PerformClick()
-                            Application.DoEvents()
-                            Assert.True(Rows("select * from bond1 where bnote = N'S2 قيد'").Count = 2, String.Join(" | ", boxes.Texts))
-                        End Sub)
+            WithScreens(Sub(boxes) SaveVoucher(f, boxes, "S2 قيد"))
         Finally
             bas139 = was
         End Try
+    End Sub
+
+    ' Vouchers > journal entry (Form120) in English mode, then Account reports > day book (Form116) for today with the
+    ' branch list on its first item ("View all"): the voucher's lines are listed (the English all-branches item was
+    ' filtered on as a branch name, and the report stayed empty).
+    <Fact>
+    Public Sub TheDayBookListsTodaysVoucherInEnglishMode()
+        Dim f = program.MainForm()
+        Dim was = close_lan
+        close_lan = 2
+        Try
+            WithScreens(Sub(boxes)
+                            SaveVoucher(f, boxes, "S2 day book")
+                            Dim book = CType(Opened("Form116", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0704")), Form116)
+                            Assert.Equal("View all", book.ComboBox1.Text)
+                            book.DateTimePicker1.Value = Today : book.DateTimePicker2.Value = Today
+                            book.ToolStripButton1.PerformClick()
+                            Application.DoEvents()
+                            Dim accounts = book.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("DataGridViewTextBoxColumn21").Value & "")).ToList()
+                            Assert.Contains("S2 صندوق  -2301", accounts)
+                        End Sub)
+        Finally
+            close_lan = was
+        End Try
+    End Sub
+
+    ' Saves a journal voucher (Form120) of 40 between the S2 accounts (made in the chart of accounts, Form113).
+    Private Shared Sub SaveVoucher(f As Form, boxes As MessageBoxes, note As String)
+        For Each a In {"2301:S2 صندوق", "2302:S2 رأس المال"}
+            If Rows("select * from treetable where anumber = '" & a.Split(":"c)(0) & "'").Count = 0 Then
+                Dim tree = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                tree.ToolStripButton1.PerformClick()
+                tree.TextBox1.Text = a.Split(":"c)(0) : tree.TextBox2.Text = a.Split(":"c)(1) : tree.ComboBox1.Text = "ميزانية"
+                tree.RadioButton6.Checked = True
+                tree.ToolStripButton2.PerformClick()
+                tree.Close()
+            End If
+        Next
+        Dim voucher = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
+        Edit(voucher.DataGridView1, 0, "Column8", "2301")
+        Edit(voucher.DataGridView1, 0, "Column2", "40")
+        Edit(voucher.DataGridView1, 1, "Column8", "2302")
+        Edit(voucher.DataGridView1, 1, "Column1", "40")
+        voucher.TextBox1.Text = note
+        boxes.Texts.Clear()
+        voucher.ToolStripButton2.PerformClick()
+        Application.DoEvents()
+        Assert.True(Rows("select * from bond1 where bnote = N'" & note & "'").Count = 2, String.Join(" | ", boxes.Texts))
+        voucher.Close()
     End Sub
 
     ''' <summary>Types the text into the grid's cell, as a user does.</summary>
