@@ -40,7 +40,7 @@ Public Class SweepAccountsVouchersTests
                             book.ToolStripButton1.PerformClick()
                             Application.DoEvents()
                             Dim accounts = book.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("DataGridViewTextBoxColumn21").Value & "")).ToList()
-                            Assert.Contains("S2 صندوق  -2301", accounts)
+                            Assert.Contains("S2 صندوق  -7321", accounts)
                         End Sub)
         Finally
             close_lan = was
@@ -49,7 +49,7 @@ Public Class SweepAccountsVouchersTests
 
     ' Saves a journal voucher (Form120) of 40 between the S2 accounts (made in the chart of accounts, Form113).
     Private Shared Sub SaveVoucher(f As Form, boxes As MessageBoxes, note As String)
-        For Each a In {"2301:S2 صندوق", "2302:S2 رأس المال"}
+        For Each a In {"7321:S2 صندوق", "7322:S2 رأس المال"}
             If Rows("select * from treetable where anumber = '" & a.Split(":"c)(0) & "'").Count = 0 Then
                 Dim tree = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
                 tree.ToolStripButton1.PerformClick()
@@ -60,9 +60,9 @@ Public Class SweepAccountsVouchersTests
             End If
         Next
         Dim voucher = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
-        Edit(voucher.DataGridView1, 0, "Column8", "2301")
+        Edit(voucher.DataGridView1, 0, "Column8", "7321")
         Edit(voucher.DataGridView1, 0, "Column2", "40")
-        Edit(voucher.DataGridView1, 1, "Column8", "2302")
+        Edit(voucher.DataGridView1, 1, "Column8", "7322")
         Edit(voucher.DataGridView1, 1, "Column1", "40")
         voucher.TextBox1.Text = note
         boxes.Texts.Clear()
