@@ -134,6 +134,9 @@ Partial Public Class Form62
         ' NFI is a shared flag set by FinderSel. It is reset so a value left by an earlier search
         ' cannot end this walk at once.
         NFI = 0
+        ' A node already selected (the first one, selected while the tree was drawn) raises no
+        ' AfterSelect when chosen again, so the selection is cleared first.
+        TreeView1.SelectedNode = Nothing
         Dim n As TreeNode
         For Each n In TreeView1.Nodes
             FinderSel(n)
