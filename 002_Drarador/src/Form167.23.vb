@@ -65,9 +65,7 @@ Partial Public Class Form167
 
             Try
 
-                If bas763 = "1" Then
-                    ' This fails when PictureBox9 has no image. The inner handler then reports
-                    ' A5420 and neither picture box is updated.
+                If bas763 = "1" And PictureBox9.Image IsNot Nothing Then
                     Dim bmp As New System.Drawing.Bitmap(PictureBox9.Image)
 
                     Dim writer As New MultiFormatWriter()
@@ -228,10 +226,6 @@ Partial Public Class Form167
 
             nline = Environment.NewLine
 
-            ' Unlike qr02, this path always overlays the logo, so PictureBox9 must hold an image
-            ' or the handler reports A5376.
-            Dim bmp As New System.Drawing.Bitmap(PictureBox9.Image)
-
             Dim writer As New MultiFormatWriter()
             Dim hints As New Dictionary(Of EncodeHintType, Object)
             ' The readable text has Arabic labels, so UTF-8 must be set for them to encode
@@ -269,6 +263,9 @@ Partial Public Class Form167
             ' Create QR code bitmap
             Dim barcodeWriter As New BarcodeWriter
             Dim qrBitmap As System.Drawing.Bitmap = barcodeWriter.Write(matrix)
+            ' With no logo in PictureBox9 the code is shown without one.
+            If PictureBox9.Image Is Nothing Then PictureBox7.Image = qrBitmap : Exit Sub
+            Dim bmp As New System.Drawing.Bitmap(PictureBox9.Image)
 
             ' Define logo size and position
             Dim enclosingRect As Integer() = matrix.getEnclosingRectangle()
