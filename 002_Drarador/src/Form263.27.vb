@@ -246,9 +246,11 @@ Partial Public Class Form263
                 Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
                 Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
-                Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                If bnumber20 <> "" Then
+                    Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                    Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                    Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                End If
 
                 ' The acount column's account is cleared only while TextBox2 still holds a value.
                 ' It is cleared further down, so this check must come before the reset.

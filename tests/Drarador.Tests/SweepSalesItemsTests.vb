@@ -48,6 +48,99 @@ Public Class SweepSalesItemsTests
                     End Sub)
     End Sub
 
+    ' Invoices > sales invoice (Form263): an invoice saved, brought back by its number, edited and saved again, then
+    ' deleted, shows no message but its question and its deletion notice (A4493 'no such table' came for the goods
+    ' delivery account and the invoice's bill9 account when they are left empty).
+    <Fact>
+    Public Sub ASalesInvoiceIsEditedAndDeletedWithNoMessage()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        If Rows("select * from stores1").Count = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+                        For Each a In {"3S41|S3 مبيعات فاتورة|متاجرة", "3S42|S3 صندوق فاتورة|ميزانية"}
+                            Dim p = a.Split("|"c)
+                            If Rows("select * from treetable where anumber = '" & p(0) & "'").Count = 0 Then
+                                Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                t.ToolStripButton1.PerformClick()
+                                t.TextBox1.Text = p(0) : t.TextBox2.Text = p(1) : t.ComboBox1.Text = p(2)
+                                t.ToolStripButton2.PerformClick()
+                                t.Close()
+                            End If
+                        Next
+                        If Rows("select * from currency").Count = 0 Then
+                            Dim money = CType(Opened("Form52", Sub() ProgramFixture.ClickMenu(f, "ButtonItem95")), Form52)
+                            money.ToolStripButton1.PerformClick()
+                            money.TextBox1.Text = "دينار" : money.TextBox3.Text = "Dinar" : money.TextBox2.Text = "1"
+                            money.ToolStripButton2.PerformClick()
+                            money.Close()
+                        End If
+                        If Rows("select * from treetable1 where mnumber = '3S4I'").Count = 0 Then
+                            Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton6.PerformClick()
+                            d.TextBox19.Text = "3S4I" : d.TextBox18.Text = "S3 مسطرة فاتورة" : d.TextBox6.Text = "10"
+                            d.ComboBox7.Text = Acc("3S41")
+                            d.ToolStripButton7.PerformClick()
+                            d.Close()
+                        End If
+                    End Sub)
+        Dim was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas249, bas41, bas42, bas417, bas750, bas653}
+        If bas42 = "" Then bas42 = CStr(Rows("select * from currency").First()("cname"))
+        m_sel = Acc("3S41") : m_sdis_s = Acc("3S41") : m_tran_s = Acc("3S41") : d_payment = Acc("3S42") : selbox = Acc("3S42")
+        bas249 = "" : bas41 = "" : bas417 = "1" : bas750 = "0" : bas653 = "0"
+        Try
+            WithScreens(Sub(boxes)
+                            Dim inv = CType(Opened("Form263", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0402")), Form263)
+                            Dim number = inv.ToolStripTextBox1.Text
+                            Line(inv, "3S4I", "2")
+                            Save(inv)
+                            Assert.True(Rows("select * from bill2 where material = '" & "S3 مسطرة فاتورة  -3S4I" & "' and amo = '2'").Count = 1, String.Join(" | ", boxes.Texts))
+                            boxes.Texts.Clear()
+                            inv.ToolStripTextBox1.Text = number
+                            inv.ToolStripTextBox1.GetType().GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(inv.ToolStripTextBox1, {EventArgs.Empty})
+                            Application.DoEvents()
+                            Line(inv, "3S4I", "3")
+                            Save(inv)
+                            Assert.True(Rows("select * from bill2 where material = '" & "S3 مسطرة فاتورة  -3S4I" & "' and amo = '3'").Count = 1, String.Join(" | ", boxes.Texts))
+                            inv.ToolStripTextBox1.Text = number
+                            inv.ToolStripTextBox1.GetType().GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(inv.ToolStripTextBox1, {EventArgs.Empty})
+                            Application.DoEvents()
+                            inv.ToolStripButton3.PerformClick()
+                            Application.DoEvents()
+                            Assert.Empty(Rows("select * from bill2 where material = '" & "S3 مسطرة فاتورة  -3S4I" & "'"))
+                            Assert.True(boxes.Texts.All(Function(t) t.StartsWith("هل تريد") Or t.StartsWith("تمت")), String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            m_sel = was(0) : m_sdis_s = was(1) : m_tran_s = was(2) : d_payment = was(3) : selbox = was(4)
+            bas249 = was(5) : bas41 = was(6) : bas42 = was(7) : bas417 = was(8) : bas750 = was(9) : bas653 = was(10)
+        End Try
+    End Sub
+
+    ' Types the item's code and the quantity into the invoice grid's first row, as a user does.
+    Private Shared Sub Line(inv As Form263, code As String, quantity As String)
+        Dim g = inv.DataGridView1
+        For Each c In {"Column1|" & code, "Column3|" & quantity}
+            Dim p = c.Split("|"c)
+            g.CurrentCell = g.Rows(0).Cells(p(0))
+            g.BeginEdit(True)
+            g.EditingControl.Text = p(1)
+            g.EndEdit()
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ' Save, then the stock panel's confirmation (Button8) when the stock is short.
+    Private Shared Sub Save(inv As Form263)
+        inv.ToolStripButton2.PerformClick()
+        Application.DoEvents()
+        If inv.GroupBox22.Visible Then inv.Button8.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Acc(number As String) As String
+        Return CStr(Rows("select * from treetable where anumber = '" & number & "'").Single()("acom"))
+    End Function
+
     Private Shared Function Rows(sql As String) As List(Of DataRow)
         Dim ds As New DataSet
         Call New SqlDataAdapter(sql, CSUD).Fill(ds)
