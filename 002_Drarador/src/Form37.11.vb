@@ -152,7 +152,7 @@ Partial Public Class Form37
                     ' Without bas618, the tax is the sum of the rounded per-line taxes in daa1.
                     Label53.Text = Format(daa1, countn)
                 End If
-            ElseIf bas653 = "0" Then
+            ElseIf bas653 = "" Or bas653 = "0" Then
                 Label53.Text = 0
             End If
 

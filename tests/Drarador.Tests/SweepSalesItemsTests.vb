@@ -116,6 +116,34 @@ Public Class SweepSalesItemsTests
         End Try
     End Sub
 
+    ' Invoices > point of sale, the restaurant's (Form37, bas652 37), in a company whose VAT option was never saved
+    ' (bas653 empty, read as no VAT as Form67 reads it): it opens with no conversion message (A3062 each time the
+    ' totals were worked out, the tax label left empty).
+    <Fact>
+    Public Sub TheRestaurantPointOfSaleOpensWithNoVatOptionSaved()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        If Rows("select * from stores1").Count = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+                        If Rows("select * from treetable where anumber = '3S51'").Count = 0 Then
+                            Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            t.ToolStripButton1.PerformClick()
+                            t.TextBox1.Text = "3S51" : t.TextBox2.Text = "S3 صندوق المطعم" : t.ComboBox1.Text = "ميزانية"
+                            t.ToolStripButton2.PerformClick()
+                        End If
+                    End Sub)
+        Dim was = {bas652, bas653, bas162}
+        bas652 = "37" : bas653 = "" : bas162 = Acc("3S51")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim pos = CType(Opened("Form37", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0401")), Form37)
+                            Assert.True(boxes.Texts.All(Function(t) Not t.Contains("Conversion")), String.Join(" | ", boxes.Texts))
+                            Assert.Equal("0", pos.Label53.Text)
+                        End Sub)
+        Finally
+            bas652 = was(0) : bas653 = was(1) : bas162 = was(2)
+        End Try
+    End Sub
+
     ' Types the item's code and the quantity into the invoice grid's first row, as a user does.
     Private Shared Sub Line(inv As Form263, code As String, quantity As String)
         Dim g = inv.DataGridView1
