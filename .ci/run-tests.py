@@ -5,7 +5,7 @@
 # (three after its tests finished): a run whose tests finished is counted from the runner's verbose output, and one
 # that did not is started again from the beginning (the tests share one company, so they run in their whole order),
 # up to three times.
-import glob, os, re, subprocess, sys, time, xml.etree.ElementTree as ET
+import os, re, subprocess, sys, time, xml.etree.ElementTree as ET
 
 dll, runner = sys.argv[1], sys.argv[2]
 name = os.path.basename(dll)[:-4]
