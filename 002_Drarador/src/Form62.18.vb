@@ -113,7 +113,7 @@ Partial Public Class Form62
             kindd = ComboBox2.Text.Trim
             If mest = "كل المستودعات" Then
 
-                If kindd = "عرض الكل" Then
+                If kindd = "عرض الكل" Or kindd = "View all" Then
 
                     ' The running balance below depends on this order (bdate, then bkind, then
                     ' orderz); changing it changes every balance after the first row.
@@ -123,9 +123,10 @@ Partial Public Class Form62
 
             Else
 
-                ' A query is built only for the show-all choice in ComboBox2. For any other choice
+                ' A query is built only for the show-all choice in ComboBox2 ("View all" in English,
+                ' as Form62.13 sets it). For any other choice
                 ' strSQL10 keeps whatever the previous load left in it.
-                If kindd = "عرض الكل" Then
+                If kindd = "عرض الكل" Or kindd = "View all" Then
                     strSQL10 = "select * from " & name2 & " where place = @place order by bdate,bkind,orderz "
                 End If
 

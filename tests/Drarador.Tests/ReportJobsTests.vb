@@ -38,6 +38,32 @@ Public Class ReportJobsTests
                     End Sub)
     End Sub
 
+    ' Directories > items directory: the item's movement tab, with "View all" (the kind list's first item in the
+    ' default English mode), lists the sale under all stores and nothing under a store it did not move in.
+    <Fact>
+    Public Sub TheItemCardMovementFiltersByStoreWithViewAll()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        If Not d.ComboBox5.Items.Contains("Empty28") Then
+                            d.TextBox5.Text = "Empty28"
+                            d.ToolStripButton7.PerformClick()
+                            d.Close()
+                            d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        End If
+                        d.TextBox59.Text = "Ink28"
+                        Raise(d.TextBox59, "OnLeave", EventArgs.Empty)
+                        d.ListBox12.SelectedItem = d.ListBox12.Items.Cast(Of Object)().First(Function(x) CStr(x).EndsWith("-R28"))
+                        Raise(d.ListBox12, "OnDoubleClick", EventArgs.Empty)
+                        d.TabControl1.SelectedTab = d.TabPage7
+                        d.ComboBox2.SelectedIndex = 0
+                        d.ComboBox5.SelectedIndex = 0
+                        Assert.Contains("مبيع نقدي", Cells(d.DataGridView1))
+                        d.ComboBox5.SelectedItem = "Empty28"
+                        Assert.DoesNotContain("مبيع نقدي", Cells(d.DataGridView1))
+                    End Sub)
+    End Sub
+
     ' Stores > items profit and loss: run with the options it opens with, it lists the item's sale.
     <Fact>
     Public Sub TheItemsProfitListsTheSaleWithTheOptionsItOpensWith()
