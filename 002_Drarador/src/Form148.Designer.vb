@@ -696,42 +696,42 @@
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "رمز المادة"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "اسم المادة"
         Me.Column8.Name = "Column8"
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "الكمية"
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "الوحدة"
         Me.Column11.Name = "Column11"
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "السعر"
         Me.Column14.Name = "Column14"
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "الإجمالي"
         Me.Column15.Name = "Column15"
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "المستودع"
         Me.Column6.Name = "Column6"
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "اسم المادة"
         Me.Column1.Name = "Column1"
         '
         'Column16
@@ -741,7 +741,7 @@
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "الكمية"
         Me.Column2.Name = "Column2"
         '
         'Column17
@@ -751,22 +751,22 @@
         '
         'Column3
         '
-        Me.Column3.HeaderText = ""
+        Me.Column3.HeaderText = "الوحدة"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "السعر"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الإجمالي"
         Me.Column5.Name = "Column5"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "المستودع"
         Me.Column9.Name = "Column9"
         '
         'GroupBox3
@@ -937,22 +937,22 @@
         '
         'DataGridViewTextBoxColumn25
         '
-        Me.DataGridViewTextBoxColumn25.HeaderText = ""
+        Me.DataGridViewTextBoxColumn25.HeaderText = "القيمة"
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
         '
         'DataGridViewTextBoxColumn26
         '
-        Me.DataGridViewTextBoxColumn26.HeaderText = ""
+        Me.DataGridViewTextBoxColumn26.HeaderText = "الكمية"
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
         '
         'DataGridViewTextBoxColumn27
         '
-        Me.DataGridViewTextBoxColumn27.HeaderText = ""
+        Me.DataGridViewTextBoxColumn27.HeaderText = "الكلفة"
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
         '
         'DataGridViewTextBoxColumn28
         '
-        Me.DataGridViewTextBoxColumn28.HeaderText = ""
+        Me.DataGridViewTextBoxColumn28.HeaderText = "الحساب"
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
         '
         'DataGridViewTextBoxColumn29
@@ -977,22 +977,22 @@
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "القيمة"
         Me.Column20.Name = "Column20"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "الكمية"
         Me.Column21.Name = "Column21"
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "الكلفة"
         Me.Column22.Name = "Column22"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "الحساب"
         Me.Column23.Name = "Column23"
         '
         'Column24
@@ -1087,37 +1087,37 @@
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = ""
+        Me.DataGridViewTextBoxColumn16.HeaderText = "رمز المادة"
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn17
         '
-        Me.DataGridViewTextBoxColumn17.HeaderText = ""
+        Me.DataGridViewTextBoxColumn17.HeaderText = "اسم المادة"
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
         '
         'DataGridViewTextBoxColumn18
         '
-        Me.DataGridViewTextBoxColumn18.HeaderText = ""
+        Me.DataGridViewTextBoxColumn18.HeaderText = "الكمية"
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
         '
         'DataGridViewTextBoxColumn19
         '
-        Me.DataGridViewTextBoxColumn19.HeaderText = ""
+        Me.DataGridViewTextBoxColumn19.HeaderText = "الوحدة"
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         '
         'DataGridViewTextBoxColumn20
         '
-        Me.DataGridViewTextBoxColumn20.HeaderText = ""
+        Me.DataGridViewTextBoxColumn20.HeaderText = "السعر"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
         '
         'DataGridViewTextBoxColumn21
         '
-        Me.DataGridViewTextBoxColumn21.HeaderText = ""
+        Me.DataGridViewTextBoxColumn21.HeaderText = "الإجمالي"
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
         '
         'DataGridViewTextBoxColumn22
         '
-        Me.DataGridViewTextBoxColumn22.HeaderText = ""
+        Me.DataGridViewTextBoxColumn22.HeaderText = "المستودع"
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
         '
         'DataGridViewTextBoxColumn23
@@ -1132,37 +1132,37 @@
         '
         'Column30
         '
-        Me.Column30.HeaderText = ""
+        Me.Column30.HeaderText = "رمز المادة"
         Me.Column30.Name = "Column30"
         '
         'Column31
         '
-        Me.Column31.HeaderText = ""
+        Me.Column31.HeaderText = "اسم المادة"
         Me.Column31.Name = "Column31"
         '
         'Column32
         '
-        Me.Column32.HeaderText = ""
+        Me.Column32.HeaderText = "الكمية"
         Me.Column32.Name = "Column32"
         '
         'Column33
         '
-        Me.Column33.HeaderText = ""
+        Me.Column33.HeaderText = "الوحدة"
         Me.Column33.Name = "Column33"
         '
         'Column34
         '
-        Me.Column34.HeaderText = ""
+        Me.Column34.HeaderText = "السعر"
         Me.Column34.Name = "Column34"
         '
         'Column35
         '
-        Me.Column35.HeaderText = ""
+        Me.Column35.HeaderText = "الإجمالي"
         Me.Column35.Name = "Column35"
         '
         'Column36
         '
-        Me.Column36.HeaderText = ""
+        Me.Column36.HeaderText = "المستودع"
         Me.Column36.Name = "Column36"
         '
         'TextBox11

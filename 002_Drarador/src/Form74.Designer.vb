@@ -1,4 +1,4 @@
-Partial Class Form74
+﻿Partial Class Form74
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents TabControl1 As TabControl
@@ -504,12 +504,12 @@ Partial Class Form74
         'ToolStripMenuItem15
         '
         Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Text = ""
+        Me.ToolStripMenuItem15.Text = "إدراج سطر قبل"
         '
         'ToolStripMenuItem16
         '
         Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Text = ""
+        Me.ToolStripMenuItem16.Text = "إدراج سطر بعد"
         '
         'ToolStripMenuItem17
         '
@@ -959,7 +959,7 @@ Partial Class Form74
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم المعدل"
         '
         'ToolStripLabel9
         '
@@ -1517,47 +1517,47 @@ Partial Class Form74
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "رمز المادة"
         Me.Column6.Name = "Column6"
         '
         'Column1
         '
-        Me.Column1.HeaderText = ""
+        Me.Column1.HeaderText = "اسم المادة"
         Me.Column1.Name = "Column1"
         '
         'Column2
         '
-        Me.Column2.HeaderText = ""
+        Me.Column2.HeaderText = "الكمية"
         Me.Column2.Name = "Column2"
         '
         'Column3
         '
-        Me.Column3.HeaderText = "الكمية"
+        Me.Column3.HeaderText = "الوحدة"
         Me.Column3.Name = "Column3"
         '
         'Column4
         '
-        Me.Column4.HeaderText = ""
+        Me.Column4.HeaderText = "السعر"
         Me.Column4.Name = "Column4"
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "الإجمالي"
         Me.Column5.Name = "Column5"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "المستودع"
         Me.Column9.Name = "Column9"
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "رصيد المستودع"
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "رمز المادة"
+        Me.Column16.HeaderText = "الحد الأدنى في المستودع"
         Me.Column16.Name = "Column16"
         '
         'Column7
@@ -1567,7 +1567,7 @@ Partial Class Form74
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "الحد الأعلى"
         Me.Column8.Name = "Column8"
         '
         'Column10
@@ -1747,22 +1747,22 @@ Partial Class Form74
         '
         'Column30
         '
-        Me.Column30.HeaderText = ""
+        Me.Column30.HeaderText = "القيمة"
         Me.Column30.Name = "Column30"
         '
         'Column31
         '
-        Me.Column31.HeaderText = ""
+        Me.Column31.HeaderText = "الكمية"
         Me.Column31.Name = "Column31"
         '
         'Column32
         '
-        Me.Column32.HeaderText = ""
+        Me.Column32.HeaderText = "الكلفة"
         Me.Column32.Name = "Column32"
         '
         'Column33
         '
-        Me.Column33.HeaderText = ""
+        Me.Column33.HeaderText = "الحساب"
         Me.Column33.Name = "Column33"
         '
         'Column34
@@ -1782,17 +1782,17 @@ Partial Class Form74
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "القيمة"
         Me.Column20.Name = "Column20"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "الكمية"
         Me.Column21.Name = "Column21"
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "الكلفة"
         Me.Column22.Name = "Column22"
         '
         'Column24
@@ -1827,7 +1827,7 @@ Partial Class Form74
         '
         'Column42
         '
-        Me.Column42.HeaderText = ""
+        Me.Column42.HeaderText = "الكمية"
         Me.Column42.Name = "Column42"
         '
         'Column43
@@ -1837,17 +1837,17 @@ Partial Class Form74
         '
         'Column44
         '
-        Me.Column44.HeaderText = ""
+        Me.Column44.HeaderText = "السعر"
         Me.Column44.Name = "Column44"
         '
         'Column46
         '
-        Me.Column46.HeaderText = ""
+        Me.Column46.HeaderText = "الإجمالي"
         Me.Column46.Name = "Column46"
         '
         'Column47
         '
-        Me.Column47.HeaderText = ""
+        Me.Column47.HeaderText = "المستودع"
         Me.Column47.Name = "Column47"
         '
         'Process1
