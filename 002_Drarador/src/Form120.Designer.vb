@@ -708,12 +708,12 @@ Partial Class Form120
         '
         'Column10
         '
-        Me.Column10.HeaderText = "العملة"
+        Me.Column10.HeaderText = "رقم الفرع"
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "اسم الفرع"
         Me.Column11.Name = "Column11"
         '
         'Column2
@@ -778,7 +778,7 @@ Partial Class Form120
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "رقم الفرع"
         Me.Column19.Name = "Column19"
         '
         'GroupBox3
@@ -1290,7 +1290,7 @@ Partial Class Form120
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = ""
+        Me.ToolStripLabel6.Text = "الفرع"
         '
         'ToolStripComboBox2
         '

@@ -2341,7 +2341,7 @@ Partial Class Form67
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = ""
+        Me.ToolStripMenuItem3.Text = "حذف"
         '
         'PrintDocument1
         '

@@ -959,7 +959,7 @@
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = "المستخدم المعدل"
+        Me.ToolStripLabel8.Text = "المعدل"
         '
         'ToolStripLabel9
         '

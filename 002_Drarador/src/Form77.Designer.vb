@@ -672,7 +672,7 @@ Partial Class Form77
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "المعامل"
         Me.Column8.Name = "Column8"
         '
         'Column6
