@@ -589,7 +589,7 @@ Partial Class Form80
         '
         'Column14
         '
-        Me.Column14.HeaderText = ""
+        Me.Column14.HeaderText = "له تاريخ صلاحية"
         Me.Column14.Name = "Column14"
         '
         'DataGridViewTextBoxColumn1
