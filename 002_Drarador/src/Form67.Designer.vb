@@ -481,7 +481,7 @@ Partial Class Form67
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 11
-        Me.Button1.Text = ""
+        Me.Button1.Text = "1"
         '
         'Button2
         '
