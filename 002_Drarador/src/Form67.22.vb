@@ -362,6 +362,12 @@ Partial Public Class Form67
 
     End Sub
 
+    Private Sub ToolStripMenuItem3_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem3.Click
+        ' Does the same as clicking Label36, which the code enables and disables with it.
+        Label36_Click(sender, e)
+
+    End Sub
+
     Private Sub ToolStripMenuItem4_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem4.Click
         ' Does the same as clicking Label37.
         Label37_Click(sender, e)

@@ -109,6 +109,10 @@ Partial Public Class Form67
         End Try
     End Function
 
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Label25.Text = Label25.Text & 1
+    End Sub
+
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Label25.Text = Label25.Text & 2
     End Sub

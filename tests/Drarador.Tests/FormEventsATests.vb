@@ -307,14 +307,25 @@ Public Class FormEventsATests
         Assert.Equal(20, Val(f.Label12.Text))
     End Sub
 
-    ' The point of sale's keypad (Button5 "5", Button12 "0", Button10 clear) and the paid amount's change.
+    ' The point of sale's right-click delete item asks, as its delete label (Label36) does, before deleting.
+    <Fact>
+    Public Sub Form67_DeleteMenuItemAsksAsTheDeleteLabel()
+        bas652 = "67"
+        Dim f = Open(Of Form67)("ButtonItem0401")
+        boxes.Texts.Clear()
+        f.ToolStripMenuItem3.PerformClick()
+        Assert.Contains("Delete this invoice?", boxes.Texts)
+    End Sub
+
+    ' The point of sale's keypad (Button5 "5", Button12 "0", Button1 "1", Button10 clear) and the paid amount's change.
     <Fact>
     Public Sub Form67_KeypadAndTextBox5_ShowTheChange()
         bas652 = "67"
         Dim f = Open(Of Form67)("ButtonItem0401")
         ProgramFixture.Click(f, "Button5")
         ProgramFixture.Click(f, "Button12")
-        Assert.Equal("50", f.Label25.Text)
+        ProgramFixture.Click(f, "Button1")
+        Assert.Equal("501", f.Label25.Text)
         ProgramFixture.Click(f, "Button10")
         Assert.Equal("", f.Label25.Text)
         f.TextBox5.Text = "50"
