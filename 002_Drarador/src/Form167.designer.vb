@@ -852,7 +852,7 @@ Partial Class Form167
         'ToolStripLabel7
         '
         Me.ToolStripLabel7.Name = "ToolStripLabel7"
-        Me.ToolStripLabel7.Text = ""
+        Me.ToolStripLabel7.Text = "المندوب"
         '
         'ToolStripComboBox3
         '
@@ -895,7 +895,7 @@ Partial Class Form167
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -1391,17 +1391,17 @@ Partial Class Form167
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "اللون"
         Me.Column21.Name = "Column21"
         '
         'Column22
@@ -1531,7 +1531,7 @@ Partial Class Form167
         '
         'Column60
         '
-        Me.Column60.HeaderText = ""
+        Me.Column60.HeaderText = "المستهلك"
         Me.Column60.Name = "Column60"
         '
         'ListBox2
