@@ -957,7 +957,7 @@ Partial Class Form115
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -1831,7 +1831,7 @@ Partial Class Form115
         '
         'Column27
         '
-        Me.Column27.HeaderText = ""
+        Me.Column27.HeaderText = "الرقم التسلسلي"
         Me.Column27.Name = "Column27"
         '
         'Column3

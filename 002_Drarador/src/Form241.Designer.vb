@@ -967,7 +967,7 @@ Partial Class Form241
         '
         'Column27
         '
-        Me.Column27.HeaderText = ""
+        Me.Column27.HeaderText = "الرقم التسلسلي"
         Me.Column27.Name = "Column27"
         '
         'Column22
@@ -1194,7 +1194,7 @@ Partial Class Form241
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 0
-        Me.RadioButton8.Text = ""
+        Me.RadioButton8.Text = "بحث كلمات متشابهة"
         '
         'RadioButton7
         '
@@ -1202,7 +1202,7 @@ Partial Class Form241
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 1
-        Me.RadioButton7.Text = ""
+        Me.RadioButton7.Text = "يبدأ بـ"
         '
         'RadioButton6
         '
@@ -1210,7 +1210,7 @@ Partial Class Form241
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 2
-        Me.RadioButton6.Text = ""
+        Me.RadioButton6.Text = "يحتوي على"
         '
         'Process2
         '
