@@ -925,7 +925,7 @@ Partial Class Form167
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel5
         '
