@@ -2019,7 +2019,7 @@ Partial Class Form115
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المعدل"
         '
         'ToolStripLabel9
         '
