@@ -957,7 +957,7 @@ Partial Class Form115
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -987,7 +987,7 @@ Partial Class Form115
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel5
         '
@@ -1831,7 +1831,7 @@ Partial Class Form115
         '
         'Column27
         '
-        Me.Column27.HeaderText = ""
+        Me.Column27.HeaderText = "الرقم التسلسلي"
         Me.Column27.Name = "Column27"
         '
         'Column3
@@ -2019,7 +2019,7 @@ Partial Class Form115
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المعدل"
         '
         'ToolStripLabel9
         '
