@@ -2004,7 +2004,7 @@ Partial Class Form115
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "رقم الفاتورة"
+        Me.ToolStripLabel6.Text = "الفرع"
         '
         'ToolStripComboBox4
         '

@@ -892,7 +892,7 @@ Partial Class Form130
         'ToolStripLabel6
         '
         Me.ToolStripLabel6.Name = "ToolStripLabel6"
-        Me.ToolStripLabel6.Text = "رقم الفاتورة"
+        Me.ToolStripLabel6.Text = "ولد لهذه الفاتورة أمر تشغيل"
         '
         'DataGridView1
         '
