@@ -173,7 +173,8 @@ Public Class LayoutTests
                     End Sub)
     End Sub
 
-    ' Account reports > journal book (Form116) opens with all entries chosen and shows them with no message.
+    ' Account reports > journal book (Form116) opens with all entries chosen and shows them with no message; its
+    ' right-click reads the branch of the invoice to open from column 17, the branch column the list fills.
     <Fact>
     Public Sub TheDayBookRuns()
         Dim f = program.MainForm()
@@ -186,6 +187,7 @@ Public Class LayoutTests
                         book.ToolStripButton1.PerformClick()
                         Application.DoEvents()
                         Assert.True(boxes.Texts.Count = 0, String.Join(" | ", boxes.Texts))
+                        Assert.Same(book.Column19, book.DataGridView1.Columns(17))
                     End Sub)
     End Sub
 
