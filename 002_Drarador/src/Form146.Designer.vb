@@ -197,7 +197,7 @@
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = ""
+        Me.ToolStripLabel4.Text = "تعديل أمر تسليم"
         '
         'ToolStripLabel7
         '
@@ -311,12 +311,12 @@
         '
         'Column5
         '
-        Me.Column5.HeaderText = ""
+        Me.Column5.HeaderText = "افرادي التكلفة"
         Me.Column5.Name = "Column5"
         '
         'Column9
         '
-        Me.Column9.HeaderText = ""
+        Me.Column9.HeaderText = "اجمالي التكلفة"
         Me.Column9.Name = "Column9"
         '
         'Column6

@@ -466,7 +466,7 @@
         '
         'Column18
         '
-        Me.Column18.HeaderText = ""
+        Me.Column18.HeaderText = "قيمة الضريبة"
         Me.Column18.Name = "Column18"
         '
         'Column21
@@ -501,12 +501,12 @@
         '
         'Column17
         '
-        Me.Column17.HeaderText = ""
+        Me.Column17.HeaderText = "مركز الكلفة"
         Me.Column17.Name = "Column17"
         '
         'Column23
         '
-        Me.Column23.HeaderText = ""
+        Me.Column23.HeaderText = "مصدر الفاتورة"
         Me.Column23.Name = "Column23"
         '
         'Column24

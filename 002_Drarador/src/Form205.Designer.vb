@@ -907,7 +907,7 @@ Partial Class Form205
         '
         'Column11
         '
-        Me.Column11.HeaderText = ""
+        Me.Column11.HeaderText = "الخصم"
         Me.Column11.Name = "Column11"
         '
         'Column12
@@ -927,7 +927,7 @@ Partial Class Form205
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "إجمالي الكلفة"
         Me.Column20.Name = "Column20"
         '
         'Column13
@@ -967,7 +967,7 @@ Partial Class Form205
         '
         'Column22
         '
-        Me.Column22.HeaderText = ""
+        Me.Column22.HeaderText = "مصدر الفاتورة"
         Me.Column22.Name = "Column22"
         '
         'ToolStrip1
