@@ -490,12 +490,12 @@ Partial Class Form116
         '
         'Column19
         '
-        Me.Column19.HeaderText = ""
+        Me.Column19.HeaderText = "الفرع"
         Me.Column19.Name = "Column19"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "مركز الكلفة"
         Me.Column21.Name = "Column21"
         '
         'Column22
@@ -510,7 +510,7 @@ Partial Class Form116
         '
         'Column20
         '
-        Me.Column20.HeaderText = ""
+        Me.Column20.HeaderText = "مصدر الفاتورة"
         Me.Column20.Name = "Column20"
         '
         'DataGridViewTextBoxColumn1

@@ -619,7 +619,7 @@ Partial Class Form165
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox9.TabIndex = 43
-        Me.CheckBox9.Text = ""
+        Me.CheckBox9.Text = "إظهار الضريبة"
         '
         'Label25
         '
