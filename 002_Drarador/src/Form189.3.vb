@@ -128,6 +128,9 @@ Partial Public Class Form189
             oCmd.Connection.Close()
         End Try
     End Sub
+    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
+        Me.Close()
+    End Sub
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Dim kindd As String
         Try

@@ -242,7 +242,7 @@
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = ""
+        Me.ToolStripButton3.Text = "إغلاق"
         '
         'ToolStripLabel1
         '
