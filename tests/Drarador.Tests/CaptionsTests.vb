@@ -8,35 +8,35 @@ Public Class CaptionsTests
         Me.program = program
     End Sub
 
-    ' The screens whose captions are written (every screen whose layout or resources were written since the first
-    ' commit, except the main window, which the fixture opens).
-    Private Shared ReadOnly Captioned As String() = {
-        "Form4", "Form10", "Form13", "Form39", "Form43", "Form77", "Form79", "Form80", "Form81", "Form103",
-        "Form113", "Form115", "Form130", "Form143", "Form144", "Form149", "Form151", "Form152", "Form167", "Form176",
-        "Form177", "Form184", "Form217", "Form241", "Form251", "form253", "Form263", "Form74", "Form148",
-        "Form8", "Form6", "Form9", "Form14", "Form20", "Form98", "Form120", "Form67", "Form101", "Form138", "Form66", "Form16", "Form96",
-        "Form153", "Form35", "Form233", "Form116", "Form17", "Form15", "Form19", "Form189",
-        "Form205", "Form165", "Form256", "Form128", "Form146", "Form244", "Form213", "Form218",
-        "Form240", "Form117", "Form215", "Form106", "Form227", "Form12", "Form3", "Form90", "Form89", "Form87", "Form56", "Form48", "Form62", "Form231",
-        "Form37", "Form123", "Form132", "Form140", "Form209", "Form33", "Form214", "Form104", "Form211"}
+    ' Texts that the first commit's own designers give (they stay).
+    Private Shared ReadOnly FirstCommitTexts As String() = {
+        "Form168.Button1", "Form186.Button1", "Form24.Button3", "Form24.Button4", "Form247.Label110", "Form25.Button1",
+        "Form25.Button2", "Form38.Button1", "Form38.Button2", "Form88.Button1"}
 
-    ' A screen opened as the screens test opens it shows, on no button, label, box, tool-strip or menu item, tab or
+    ' Every screen opened as the screens test opens it shows, on no button, label, box, tool-strip or menu item, tab or
     ' grid column, the control's own name ("ToolStripButton2", "Label14", "Column4") as its text.
     <Fact>
     Public Sub NoScreenShowsItsControlsNames()
         Dim main = program.MainForm()
         Dim named As New List(Of String)
         Using boxes As New MessageBoxes, dialogs As New ModalCloser
-            For Each name In Captioned
-                Dim t = GetType(Form1).Assembly.GetTypes().Single(Function(x) x.Name = name)
+            For Each t In GetType(Form1).Assembly.GetTypes().Where(Function(x) GetType(Form).IsAssignableFrom(x) AndAlso
+                    Not x.IsAbstract AndAlso x.GetConstructor(Type.EmptyTypes) IsNot Nothing AndAlso
+                    Not {"Form1", "Form61", "Form242"}.Contains(x.Name))
+                Dim name = t.Name
                 main.Activate()
                 Application.DoEvents()
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(t), Form)
                 dialogs.Screen = f
-                f.Show()
+                Dim fields = t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                Try
+                    f.Show()
+                Catch ex As ObjectDisposedException
+                    fields = {} ' the screen closed itself while loading, as the screens test allows
+                End Try
                 Application.DoEvents()
-                For Each field In t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                For Each field In fields
                     Dim part = field.GetValue(f)
                     If part Is Nothing Then Continue For
                     Dim shown As String = Nothing
@@ -63,6 +63,7 @@ Public Class CaptionsTests
                 Next
             Next
         End Using
+        named = named.Except(FirstCommitTexts).ToList()
         Assert.True(named.Count = 0, "texts that are the control's name: " & String.Join(", ", named))
     End Sub
 
