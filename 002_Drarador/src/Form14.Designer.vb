@@ -777,7 +777,7 @@ Partial Class Form14
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 66
-        Me.Label35.Text = "الحسابات"
+        Me.Label35.Text = "موافق"
         '
         'Label31
         '
@@ -1399,7 +1399,7 @@ Partial Class Form14
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 132
-        Me.Button9.Text = ""
+        Me.Button9.Text = "متابعة"
         '
         'Button11
         '
@@ -1407,7 +1407,7 @@ Partial Class Form14
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 133
-        Me.Button11.Text = ""
+        Me.Button11.Text = "إغلاق"
         '
         'Button12
         '
@@ -1415,7 +1415,7 @@ Partial Class Form14
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 134
-        Me.Button12.Text = ""
+        Me.Button12.Text = "اختيار"
         '
         'Button13
         '
@@ -1423,7 +1423,7 @@ Partial Class Form14
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 135
-        Me.Button13.Text = ""
+        Me.Button13.Text = "إغلاق"
         '
         'Button14
         '
@@ -1431,7 +1431,7 @@ Partial Class Form14
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 136
-        Me.Button14.Text = ""
+        Me.Button14.Text = "إضافة"
         '
         'Button15
         '
@@ -1439,7 +1439,7 @@ Partial Class Form14
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 137
-        Me.Button15.Text = ""
+        Me.Button15.Text = "موافق"
         '
         'Button16
         '
@@ -1447,7 +1447,7 @@ Partial Class Form14
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 138
-        Me.Button16.Text = ""
+        Me.Button16.Text = "مسح"
         '
         'Button17
         '
@@ -1455,7 +1455,7 @@ Partial Class Form14
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 139
-        Me.Button17.Text = ""
+        Me.Button17.Text = "إغلاق"
         '
         'Button18
         '
@@ -1463,7 +1463,7 @@ Partial Class Form14
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 140
-        Me.Button18.Text = ""
+        Me.Button18.Text = "تنفيذ"
         '
         'ProgressBar1
         '
