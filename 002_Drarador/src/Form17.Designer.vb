@@ -226,7 +226,7 @@ Partial Class Form17
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 17
-        Me.Button1.Text = ""
+        Me.Button1.Text = "عرض"
         '
         'Button2
         '
@@ -234,7 +234,7 @@ Partial Class Form17
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 18
-        Me.Button2.Text = ""
+        Me.Button2.Text = "إغلاق"
         '
         'Label4
         '

@@ -440,7 +440,7 @@ Partial Class Form96
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox3.TabIndex = 21
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "إخفاء القائمة"
         '
         'DateTimePicker2
         '
