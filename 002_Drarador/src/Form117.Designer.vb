@@ -224,7 +224,7 @@ Partial Class Form117
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "معاملة جديدة"
         '
         'ToolStrip1
         '

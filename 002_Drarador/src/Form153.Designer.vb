@@ -877,22 +877,22 @@ Partial Class Form153
         '
         'Column7
         '
-        Me.Column7.HeaderText = ""
+        Me.Column7.HeaderText = "المستوى"
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = ""
+        Me.Column8.HeaderText = "ضمن المجموع"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "رمز الحساب"
+        Me.Column9.HeaderText = "المطابقة"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "السند المخالف"
         Me.Column10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn5

@@ -710,7 +710,7 @@
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "رقم المعاملة"
         '
         'ToolStripButton6
         '
@@ -740,7 +740,7 @@
         'ToolStripLabel3
         '
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
-        Me.ToolStripLabel3.Text = ""
+        Me.ToolStripLabel3.Text = "المستخدم"
         '
         'ToolStripLabel4
         '
@@ -750,7 +750,7 @@
         'ToolStripLabel5
         '
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
-        Me.ToolStripLabel5.Text = ""
+        Me.ToolStripLabel5.Text = "معاملة جديدة"
         '
         'Form218
         '
