@@ -175,7 +175,7 @@ Partial Class Form106
         '
         'Column6
         '
-        Me.Column6.HeaderText = ""
+        Me.Column6.HeaderText = "الوحدة الأساسية"
         Me.Column6.Name = "Column6"
         '
         'Column7
@@ -308,7 +308,7 @@ Partial Class Form106
         '
         'DataGridViewTextBoxColumn16
         '
-        Me.DataGridViewTextBoxColumn16.HeaderText = ""
+        Me.DataGridViewTextBoxColumn16.HeaderText = "الوصف"
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
         '
         'DataGridViewTextBoxColumn20

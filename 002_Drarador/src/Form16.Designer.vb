@@ -604,7 +604,7 @@ Partial Class Form16
         '
         'Column10
         '
-        Me.Column10.HeaderText = ""
+        Me.Column10.HeaderText = "حالة التدقيق"
         Me.Column10.Name = "Column10"
         '
         'Column9

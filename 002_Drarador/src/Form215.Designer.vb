@@ -302,7 +302,7 @@ Partial Class Form215
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = ""
+        Me.DataGridViewTextBoxColumn13.HeaderText = "البطاقة الائتمانية"
         Me.DataGridViewTextBoxColumn13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn14

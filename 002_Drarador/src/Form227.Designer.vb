@@ -233,7 +233,7 @@ Partial Class Form227
         '
         'Column15
         '
-        Me.Column15.HeaderText = ""
+        Me.Column15.HeaderText = "مصدر الفاتورة"
         Me.Column15.Name = "Column15"
         '
         'Column1
@@ -273,7 +273,7 @@ Partial Class Form227
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "الرقم الضريبي"
         Me.Column13.Name = "Column13"
         '
         'Column6
