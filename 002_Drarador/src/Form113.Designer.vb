@@ -771,7 +771,7 @@ Partial Class Form113
         '
         'Column6
         '
-        Me.Column6.HeaderText = "العملة"
+        Me.Column6.HeaderText = "الفرع"
         Me.Column6.Name = "Column6"
         '
         'Column7
