@@ -944,7 +944,7 @@ Partial Class Form103
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم المعدل"
         '
         'ToolStripLabel9
         '
@@ -3276,12 +3276,12 @@ Partial Class Form103
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column44
@@ -3301,12 +3301,12 @@ Partial Class Form103
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "اللون"
         Me.Column21.Name = "Column21"
         '
         'Column56
         '
-        Me.Column56.HeaderText = ""
+        Me.Column56.HeaderText = "الرقم التسلسلي"
         Me.Column56.Name = "Column56"
         '
         'Column22

@@ -945,7 +945,7 @@ Partial Class Form251
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم المعدل"
         '
         'ToolStripLabel9
         '
@@ -3225,22 +3225,22 @@ Partial Class Form251
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "اللون"
         Me.Column21.Name = "Column21"
         '
         'Column56
         '
-        Me.Column56.HeaderText = ""
+        Me.Column56.HeaderText = "الرقم التسلسلي"
         Me.Column56.Name = "Column56"
         '
         'Column22

@@ -753,22 +753,22 @@ Partial Class Form263
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "اللون"
         Me.Column21.Name = "Column21"
         '
         'Column56
         '
-        Me.Column56.HeaderText = ""
+        Me.Column56.HeaderText = "الرقم التسلسلي"
         Me.Column56.Name = "Column56"
         '
         'Column22
@@ -1631,7 +1631,7 @@ Partial Class Form263
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم المعدل"
         '
         'ToolStripLabel9
         '
@@ -3586,7 +3586,7 @@ Partial Class Form263
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "رقم الفاتورة"
         '
         'ToolStripButton6
         '
@@ -3616,7 +3616,7 @@ Partial Class Form263
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "المستخدم"
         '
         'ToolStripLabel5
         '
