@@ -878,7 +878,7 @@ Partial Public Class Form138
         'ToolStripLabel4
         '
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
-        Me.ToolStripLabel4.Text = ""
+        Me.ToolStripLabel4.Text = "المجموعة"
         '
         'ToolStripComboBox1
         '
@@ -908,7 +908,7 @@ Partial Public Class Form138
         'ToolStripLabel2
         '
         Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = ""
+        Me.ToolStripLabel2.Text = "بحث بالاسم"
         '
         'ToolStripTextBox1
         '
@@ -1302,7 +1302,7 @@ Partial Public Class Form138
         'ToolStripLabel1
         '
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
-        Me.ToolStripLabel1.Text = ""
+        Me.ToolStripLabel1.Text = "مجال العمل / الشركة"
         '
         'ToolStripComboBox2
         '

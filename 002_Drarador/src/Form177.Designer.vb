@@ -689,7 +689,7 @@ Partial Class Form177
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم المعدل"
         '
         'ToolStripLabel9
         '
@@ -724,7 +724,7 @@ Partial Class Form177
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column5
@@ -739,12 +739,12 @@ Partial Class Form177
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "اللون"
         Me.Column21.Name = "Column21"
         '
         'Column22
@@ -1179,7 +1179,7 @@ Partial Class Form177
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = ""
+        Me.ToolStripMenuItem1.Text = "رمز المادة"
         '
         'TextBox2
         '

@@ -540,7 +540,7 @@ Partial Class Form217
         '
         'Column12
         '
-        Me.Column12.HeaderText = ""
+        Me.Column12.HeaderText = "البيان"
         Me.Column12.Name = "Column12"
         '
         'Column5
@@ -555,12 +555,12 @@ Partial Class Form217
         '
         'Column13
         '
-        Me.Column13.HeaderText = ""
+        Me.Column13.HeaderText = "القياس"
         Me.Column13.Name = "Column13"
         '
         'Column21
         '
-        Me.Column21.HeaderText = ""
+        Me.Column21.HeaderText = "اللون"
         Me.Column21.Name = "Column21"
         '
         'Column22
@@ -674,7 +674,7 @@ Partial Class Form217
         'ToolStripLabel8
         '
         Me.ToolStripLabel8.Name = "ToolStripLabel8"
-        Me.ToolStripLabel8.Text = ""
+        Me.ToolStripLabel8.Text = "المستخدم المعدل"
         '
         'ToolStripLabel9
         '
@@ -1259,7 +1259,7 @@ Partial Class Form217
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = ""
+        Me.ToolStripMenuItem1.Text = "رمز المادة"
         '
         'ListBox7
         '
