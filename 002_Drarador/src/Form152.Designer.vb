@@ -238,25 +238,25 @@ Partial Public Class Form152
         '
         Me.BubbleButton3.Name = "BubbleButton3"
         Me.BubbleButton3.Text = "عقد صيانة"
-        Me.BubbleButton3.TooltipText = "BubbleButton3"
+        Me.BubbleButton3.TooltipText = "عقد صيانة"
         '
         'BubbleButton4
         '
         Me.BubbleButton4.Name = "BubbleButton4"
         Me.BubbleButton4.Text = "تقرير دعم فني"
-        Me.BubbleButton4.TooltipText = "BubbleButton4"
+        Me.BubbleButton4.TooltipText = "تقرير دعم فني"
         '
         'BubbleButton5
         '
         Me.BubbleButton5.Name = "BubbleButton5"
         Me.BubbleButton5.Text = "اتصال دعم فني"
-        Me.BubbleButton5.TooltipText = "BubbleButton5"
+        Me.BubbleButton5.TooltipText = "اتصال دعم فني"
         '
         'BubbleButton6
         '
         Me.BubbleButton6.Name = "BubbleButton6"
         Me.BubbleButton6.Text = ""
-        Me.BubbleButton6.TooltipText = "BubbleButton6"
+        Me.BubbleButton6.TooltipText = ""
         '
         'BubbleBarTab1
         '
@@ -268,97 +268,97 @@ Partial Public Class Form152
         '
         Me.BubbleButton1.Name = "BubbleButton1"
         Me.BubbleButton1.Text = "بطاقات عقود الصيانة"
-        Me.BubbleButton1.TooltipText = "BubbleButton1"
+        Me.BubbleButton1.TooltipText = "بطاقات عقود الصيانة"
         '
         'BubbleButton2
         '
         Me.BubbleButton2.Name = "BubbleButton2"
         Me.BubbleButton2.Text = "تقرير الاتصالات المعلقة"
-        Me.BubbleButton2.TooltipText = "BubbleButton2"
+        Me.BubbleButton2.TooltipText = "تقرير الاتصالات المعلقة"
         '
         'BubbleButton7
         '
         Me.BubbleButton7.Name = "BubbleButton7"
         Me.BubbleButton7.Text = "تقرير حركة قسم الدعم الفني"
-        Me.BubbleButton7.TooltipText = "BubbleButton7"
+        Me.BubbleButton7.TooltipText = "تقرير حركة قسم الدعم الفني"
         '
         'BubbleButton8
         '
         Me.BubbleButton8.Name = "BubbleButton8"
         Me.BubbleButton8.Text = "سجل التقارير للاتصال"
-        Me.BubbleButton8.TooltipText = "BubbleButton8"
+        Me.BubbleButton8.TooltipText = "سجل التقارير للاتصال"
         '
         'BubbleButton9
         '
         Me.BubbleButton9.Name = "BubbleButton9"
         Me.BubbleButton9.Text = ""
-        Me.BubbleButton9.TooltipText = "BubbleButton9"
+        Me.BubbleButton9.TooltipText = ""
         '
         'BubbleButton10
         '
         Me.BubbleButton10.Name = "BubbleButton10"
         Me.BubbleButton10.Text = ""
-        Me.BubbleButton10.TooltipText = "BubbleButton10"
+        Me.BubbleButton10.TooltipText = ""
         '
         'BubbleButton11
         '
         Me.BubbleButton11.Name = "BubbleButton11"
         Me.BubbleButton11.Text = ""
-        Me.BubbleButton11.TooltipText = "BubbleButton11"
+        Me.BubbleButton11.TooltipText = ""
         '
         'BubbleButton12
         '
         Me.BubbleButton12.Name = "BubbleButton12"
         Me.BubbleButton12.Text = ""
-        Me.BubbleButton12.TooltipText = "BubbleButton12"
+        Me.BubbleButton12.TooltipText = ""
         '
         'BubbleButton13
         '
         Me.BubbleButton13.Name = "BubbleButton13"
         Me.BubbleButton13.Text = "تقارير الدعم الفني"
-        Me.BubbleButton13.TooltipText = "BubbleButton13"
+        Me.BubbleButton13.TooltipText = "تقارير الدعم الفني"
         '
         'BubbleButton15
         '
         Me.BubbleButton15.Name = "BubbleButton15"
         Me.BubbleButton15.Text = ""
-        Me.BubbleButton15.TooltipText = "BubbleButton15"
+        Me.BubbleButton15.TooltipText = ""
         '
         'BubbleButton16
         '
         Me.BubbleButton16.Name = "BubbleButton16"
         Me.BubbleButton16.Text = ""
-        Me.BubbleButton16.TooltipText = "BubbleButton16"
+        Me.BubbleButton16.TooltipText = ""
         '
         'BubbleButton18
         '
         Me.BubbleButton18.Name = "BubbleButton18"
         Me.BubbleButton18.Text = ""
-        Me.BubbleButton18.TooltipText = "BubbleButton18"
+        Me.BubbleButton18.TooltipText = ""
         '
         'BubbleButton20
         '
         Me.BubbleButton20.Name = "BubbleButton20"
         Me.BubbleButton20.Text = ""
-        Me.BubbleButton20.TooltipText = "BubbleButton20"
+        Me.BubbleButton20.TooltipText = ""
         '
         'BubbleButton21
         '
         Me.BubbleButton21.Name = "BubbleButton21"
         Me.BubbleButton21.Text = "بطاقات عقود الصيانة"
-        Me.BubbleButton21.TooltipText = "BubbleButton21"
+        Me.BubbleButton21.TooltipText = "بطاقات عقود الصيانة"
         '
         'BubbleButton23
         '
         Me.BubbleButton23.Name = "BubbleButton23"
         Me.BubbleButton23.Text = "بطاقات عقود الصيانة"
-        Me.BubbleButton23.TooltipText = "BubbleButton23"
+        Me.BubbleButton23.TooltipText = "بطاقات عقود الصيانة"
         '
         'BubbleButton22
         '
         Me.BubbleButton22.Name = "BubbleButton22"
         Me.BubbleButton22.Text = "دليل العناوين"
-        Me.BubbleButton22.TooltipText = "BubbleButton22"
+        Me.BubbleButton22.TooltipText = "دليل العناوين"
         '
         'BubbleBarTab2
         '
@@ -370,31 +370,31 @@ Partial Public Class Form152
         '
         Me.BubbleButton25.Name = "BubbleButton25"
         Me.BubbleButton25.Text = "سلة الطلبات"
-        Me.BubbleButton25.TooltipText = "BubbleButton25"
+        Me.BubbleButton25.TooltipText = "سلة الطلبات"
         '
         'BubbleButton26
         '
         Me.BubbleButton26.Name = "BubbleButton26"
         Me.BubbleButton26.Text = "سجل دخول العملاء"
-        Me.BubbleButton26.TooltipText = "BubbleButton26"
+        Me.BubbleButton26.TooltipText = "سجل دخول العملاء"
         '
         'BubbleButton27
         '
         Me.BubbleButton27.Name = "BubbleButton27"
         Me.BubbleButton27.Text = "سجل دخول العملاء القديم"
-        Me.BubbleButton27.TooltipText = "BubbleButton27"
+        Me.BubbleButton27.TooltipText = "سجل دخول العملاء القديم"
         '
         'BubbleButton24
         '
         Me.BubbleButton24.Name = "BubbleButton24"
         Me.BubbleButton24.Text = ""
-        Me.BubbleButton24.TooltipText = "BubbleButton24"
+        Me.BubbleButton24.TooltipText = ""
         '
         'BubbleButton14
         '
         Me.BubbleButton14.Name = "BubbleButton14"
         Me.BubbleButton14.Text = "سجل نشاط المستخدمين"
-        Me.BubbleButton14.TooltipText = "BubbleButton14"
+        Me.BubbleButton14.TooltipText = "سجل نشاط المستخدمين"
         '
         'ExpandablePanel1
         '
