@@ -290,7 +290,7 @@ Partial Class Form90
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 4
-        Me.Button15.Text = "الحسابات"
+        Me.Button15.Text = "موافق"
         '
         'Button16
         '
@@ -779,7 +779,7 @@ Partial Class Form90
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 65
-        Me.Label15.Text = "السابق"
+        Me.Label15.Text = "الأول"
         '
         'Label14
         '
@@ -795,7 +795,7 @@ Partial Class Form90
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 67
-        Me.Label13.Text = "الأول"
+        Me.Label13.Text = "السابق"
         '
         'Label12
         '
@@ -1051,7 +1051,7 @@ Partial Class Form90
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 97
-        Me.Label35.Text = "الحسابات"
+        Me.Label35.Text = "موافق"
         '
         'Label34
         '
@@ -1343,7 +1343,7 @@ Partial Class Form90
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 123
-        Me.Label51.Text = "تجاهل"
+        Me.Label51.Text = "حفظ"
         '
         'Label52
         '
@@ -1384,7 +1384,7 @@ Partial Class Form90
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 128
-        Me.Label55.Text = "عرض الحسابات"
+        Me.Label55.Text = "حفظ التعديلات"
         '
         'Label56
         '
@@ -1447,7 +1447,7 @@ Partial Class Form90
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 136
-        Me.Label60.Text = "إلغاء"
+        Me.Label60.Text = "إضافة"
         '
         'Label61
         '
@@ -1613,7 +1613,7 @@ Partial Class Form90
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 157
-        Me.Button3.Text = "إلغاء"
+        Me.Button3.Text = "إضافة"
         '
         'Button4
         '
@@ -1629,7 +1629,7 @@ Partial Class Form90
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 159
-        Me.Button5.Text = "عرض الحسابات"
+        Me.Button5.Text = "حفظ التعديلات"
         '
         'Button6
         '
@@ -1653,7 +1653,7 @@ Partial Class Form90
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 162
-        Me.Button8.Text = "تجاهل"
+        Me.Button8.Text = "حفظ"
         '
         'Button9
         '
