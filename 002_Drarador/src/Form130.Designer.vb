@@ -379,7 +379,7 @@ Partial Class Form130
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 11
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث التالي"
         '
         'Label13
         '

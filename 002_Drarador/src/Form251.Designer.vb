@@ -2935,7 +2935,7 @@ Partial Class Form251
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "إغلاق"
+        Me.ButtonX1.Text = "تعديل الفواتير"
         '
         'ComboBox23
         '
@@ -3369,7 +3369,7 @@ Partial Class Form251
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 197
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث التالي"
         '
         'GroupBox22
         '
