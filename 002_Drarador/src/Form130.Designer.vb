@@ -520,7 +520,7 @@ Partial Class Form130
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 28
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '

@@ -1100,7 +1100,7 @@ Partial Class Form251
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 18
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
