@@ -497,7 +497,7 @@ Partial Class Form12
         'MenuItem35
         '
         Me.MenuItem35.Index = 23
-        Me.MenuItem35.Text = "المستودع"
+        Me.MenuItem35.Text = "بحث عن مادة"
         '
         'MenuItem36
         '

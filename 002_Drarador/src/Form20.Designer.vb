@@ -705,7 +705,7 @@ Partial Class Form20
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 49
-        Me.Label38.Text = "حذف"
+        Me.Label38.Text = "حفظ التعديلات"
         '
         'Label41
         '
@@ -746,7 +746,7 @@ Partial Class Form20
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 54
-        Me.Label43.Text = "حفظ"
+        Me.Label43.Text = "دليل الحسابات"
         '
         'Label45
         '
@@ -880,7 +880,7 @@ Partial Class Form20
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 70
-        Me.Button3.Text = "حفظ"
+        Me.Button3.Text = "دليل الحسابات"
         '
         'Button4
         '
@@ -896,7 +896,7 @@ Partial Class Form20
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 72
-        Me.Button5.Text = "حذف"
+        Me.Button5.Text = "حفظ التعديلات"
         '
         'Button6
         '
