@@ -1118,7 +1118,7 @@ Partial Class Form103
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 18
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "اتصل بنا"
         '
         'Label218
         '
@@ -3410,7 +3410,7 @@ Partial Class Form103
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 199
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث"
         '
         'GroupBox22
         '
