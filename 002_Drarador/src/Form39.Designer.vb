@@ -283,7 +283,7 @@ Partial Class Form39
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 18
-        Me.Label3.Text = "المادة"
+        Me.Label3.Text = "عرض"
         '
         'Label13
         '
@@ -426,7 +426,7 @@ Partial Class Form39
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 36
-        Me.Label4.Text = "الوحدة"
+        Me.Label4.Text = "إغلاق"
         '
         'GroupBox2
         '
