@@ -391,7 +391,7 @@ Partial Class Form113
         'ToolStripMenuItem9
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Text = "تحديث شجرة الحسابات"
+        Me.ToolStripMenuItem9.Text = "تصدير الحسابات إلى Excel"
         '
         'ToolStripMenuItem05
         '
