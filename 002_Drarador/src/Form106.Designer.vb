@@ -388,7 +388,7 @@ Partial Class Form106
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 21
-        Me.Label10.Text = "المواد"
+        Me.Label10.Text = "المجموعات"
         '
         'Label6
         '
