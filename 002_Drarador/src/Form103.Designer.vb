@@ -748,7 +748,7 @@ Partial Class Form103
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "خيارات"
+        Me.ToolStripMenuItem25.Text = "إعادة حفظ الفواتير"
         '
         'ToolStripMenuItem26
         '
@@ -2951,7 +2951,7 @@ Partial Class Form103
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
         Me.GroupPanel1.TabIndex = 178
-        Me.GroupPanel1.Text = "خيارات"
+        Me.GroupPanel1.Text = "إعادة حفظ الفواتير"
         Me.GroupPanel1.Visible = False
         '
         'ButtonX1
@@ -2960,7 +2960,7 @@ Partial Class Form103
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "إغلاق"
+        Me.ButtonX1.Text = "إعادة الحفظ"
         '
         'ComboBox23
         '
