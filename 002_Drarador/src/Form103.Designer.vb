@@ -1054,7 +1054,7 @@ Partial Class Form103
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 1
-        Me.Button6.Text = "تعديل"
+        Me.Button6.Text = "حفظ"
         '
         'TextBox16
         '
@@ -3796,7 +3796,7 @@ Partial Class Form103
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 240
-        Me.Label11.Text = "بحث"
+        Me.Label11.Text = "إنشاء حساب جديد"
         '
         'ListBox3
         '
