@@ -748,7 +748,7 @@ Partial Class Form103
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "خيارات"
+        Me.ToolStripMenuItem25.Text = "إعادة حفظ الفواتير"
         '
         'ToolStripMenuItem26
         '
@@ -1054,7 +1054,7 @@ Partial Class Form103
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 1
-        Me.Button6.Text = "تعديل"
+        Me.Button6.Text = "حفظ"
         '
         'TextBox16
         '
@@ -1118,7 +1118,7 @@ Partial Class Form103
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 18
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "اتصل بنا"
         '
         'Label218
         '
@@ -1578,7 +1578,7 @@ Partial Class Form103
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 58
-        Me.Button11.Text = "تحويل العملة"
+        Me.Button11.Text = "توزيع الخصم"
         '
         'Label18
         '
@@ -2951,7 +2951,7 @@ Partial Class Form103
         Me.GroupPanel1.Name = "GroupPanel1"
         Me.GroupPanel1.Size = New System.Drawing.Size(112, 62)
         Me.GroupPanel1.TabIndex = 178
-        Me.GroupPanel1.Text = "خيارات"
+        Me.GroupPanel1.Text = "إعادة حفظ الفواتير"
         Me.GroupPanel1.Visible = False
         '
         'ButtonX1
@@ -2960,7 +2960,7 @@ Partial Class Form103
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "إغلاق"
+        Me.ButtonX1.Text = "إعادة الحفظ"
         '
         'ComboBox23
         '
@@ -3410,7 +3410,7 @@ Partial Class Form103
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 199
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث"
         '
         'GroupBox22
         '
@@ -3796,7 +3796,7 @@ Partial Class Form103
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 240
-        Me.Label11.Text = "بحث"
+        Me.Label11.Text = "إنشاء حساب جديد"
         '
         'ListBox3
         '
