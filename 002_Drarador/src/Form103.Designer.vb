@@ -3410,7 +3410,7 @@ Partial Class Form103
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 199
-        Me.Button5.Text = "بحث"
+        Me.Button5.Text = "بحث التالي"
         '
         'GroupBox22
         '

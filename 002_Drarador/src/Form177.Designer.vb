@@ -908,7 +908,7 @@ Partial Class Form177
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 26
-        Me.Button5.Text = "بحث"
+        Me.Button5.Text = "بحث التالي"
         '
         'TextBox5
         '
