@@ -1059,7 +1059,7 @@ Partial Class Form56
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 81
-        Me.Label70.Text = "حفظ"
+        Me.Label70.Text = "موافق"
         '
         'Label72
         '
@@ -1075,7 +1075,7 @@ Partial Class Form56
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 83
-        Me.Button6.Text = "حفظ"
+        Me.Button6.Text = "موافق"
         '
         'Button5
         '
@@ -1083,7 +1083,7 @@ Partial Class Form56
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 84
-        Me.Button5.Text = "حفظ"
+        Me.Button5.Text = "موافق"
         '
         'GroupBox5
         '
@@ -1315,7 +1315,7 @@ Partial Class Form56
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 1
-        Me.Button7.Text = "ترحيل"
+        Me.Button7.Text = "موافق"
         '
         'Label95
         '
@@ -1323,7 +1323,7 @@ Partial Class Form56
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 105
-        Me.Label95.Text = "ترحيل"
+        Me.Label95.Text = "موافق"
         '
         'Label96
         '
