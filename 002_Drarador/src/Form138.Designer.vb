@@ -918,7 +918,7 @@ Partial Public Class Form138
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "عرض الكل"
+        Me.ToolStripButton1.Text = "بحث"
         '
         'TextBox7
         '
@@ -1332,7 +1332,7 @@ Partial Public Class Form138
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "تحديث"
+        Me.ToolStripButton7.Text = "استيراد من Excel"
         '
         'Label77
         '

@@ -320,7 +320,7 @@
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "حفظ"
+        Me.ToolStripMenuItem25.Text = "إعادة حفظ جميع المناقلات"
         '
         'ToolStripMenuItem33
         '

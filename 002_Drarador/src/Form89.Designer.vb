@@ -1573,7 +1573,7 @@ Partial Class Form89
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 151
-        Me.Label25.Text = "عرض"
+        Me.Label25.Text = "التالي"
         '
         'Label22
         '
