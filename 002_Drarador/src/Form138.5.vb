@@ -205,7 +205,9 @@ Partial Public Class Form138
                 Item.SubItems.Add(data_row3("taa32"))
                 Item.SubItems.Add(data_row3("taa06"))
             Next
-            If ToolStripComboBox1.Text <> "عرض الكل" Then
+            ' An empty filter lists every card, as "عرض الكل" does, so neither selects the first row (an
+            ' empty book has none).
+            If ToolStripComboBox1.Text <> "عرض الكل" And ToolStripComboBox1.Text.Trim <> "" Then
 
                 ListView1.Items(0).Selected = True
 

@@ -104,7 +104,8 @@ Public Class AccountsTests
         Assert.Contains(texts, Function(t) t.Contains("9251"))
     End Sub
 
-    ' Address book (Form138): saving a card with no list filter reloads the list with every card (it reran the
+    ' Address book (Form138): with no list filter the empty book lists nothing with no message (A3081 came from
+    ' selecting a first row that was not there), and saving a card reloads the list with every card (it reran the
     ' duplicate check's query, which names @nn1).
     <Fact>
     Public Sub TheAddressBookListsTheSavedCardWithNoFilter()
@@ -112,6 +113,7 @@ Public Class AccountsTests
         WithScreens(Sub(boxes)
                         Dim b = CType(Opened("Form138", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0204")), Form138)
                         b.ToolStripComboBox1.Text = ""
+                        If Rows("select * from drarador027").Count = 0 Then Assert.True(boxes.Texts.Count = 0, String.Join(" | ", boxes.Texts))
                         b.TextBox7.Text = "AbNoFilterCard"
                         Raise(b.TextBox7, "OnLeave", EventArgs.Empty)
                         b.ComboBox1.Text = "AbClients"
