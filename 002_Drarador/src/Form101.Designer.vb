@@ -423,7 +423,7 @@ Partial Class Form101
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 16
-        Me.Label60.Text = "إلغاء"
+        Me.Label60.Text = "إضافة"
         '
         'Label62
         '
@@ -589,7 +589,7 @@ Partial Class Form101
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 37
-        Me.Button3.Text = "إلغاء"
+        Me.Button3.Text = "إضافة"
         '
         'Button4
         '
@@ -685,7 +685,7 @@ Partial Class Form101
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 49
-        Me.Button15.Text = "مسح"
+        Me.Button15.Text = "إضافة"
         '
         'Button16
         '
@@ -693,7 +693,7 @@ Partial Class Form101
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 50
-        Me.Button16.Text = "الحسابات"
+        Me.Button16.Text = "إغلاق"
         '
         'Button17
         '
@@ -1250,7 +1250,7 @@ Partial Class Form101
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 119
-        Me.Label27.Text = "حفظ"
+        Me.Label27.Text = "إغلاق"
         '
         'ListBox2
         '
@@ -1340,7 +1340,7 @@ Partial Class Form101
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 127
-        Me.Label38.Text = "مسح"
+        Me.Label38.Text = "إضافة"
         '
         'Label39
         '
@@ -1348,7 +1348,7 @@ Partial Class Form101
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 128
-        Me.Label39.Text = "الحسابات"
+        Me.Label39.Text = "إغلاق"
         '
         'Label40
         '
@@ -1479,12 +1479,12 @@ Partial Class Form101
         'MenuItem6
         '
         Me.MenuItem6.Index = 5
-        Me.MenuItem6.Text = "حفظ"
+        Me.MenuItem6.Text = "إغلاق"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 6
-        Me.MenuItem3.Text = "إلغاء"
+        Me.MenuItem3.Text = "إضافة"
         '
         'MenuItem7
         '
