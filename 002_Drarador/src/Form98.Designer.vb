@@ -216,7 +216,7 @@ Partial Class Form98
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 7
-        Me.Label13.Text = "حفظ التعديلات"
+        Me.Label13.Text = "إغلاق"
         '
         'Label11
         '
@@ -390,7 +390,7 @@ Partial Class Form98
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 22
-        Me.Button5.Text = "حذف"
+        Me.Button5.Text = "حفظ"
         '
         'ProgressBar1
         '
@@ -657,7 +657,7 @@ Partial Class Form98
         'MenuItem6
         '
         Me.MenuItem6.Index = 6
-        Me.MenuItem6.Text = "حفظ التعديلات"
+        Me.MenuItem6.Text = "إغلاق"
         '
         'Label14
         '
@@ -839,7 +839,7 @@ Partial Class Form98
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 72
-        Me.Label38.Text = "حذف"
+        Me.Label38.Text = "حفظ"
         '
         'Label39
         '
@@ -863,7 +863,7 @@ Partial Class Form98
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 75
-        Me.Label43.Text = "حفظ"
+        Me.Label43.Text = "دليل الحسابات"
         '
         'Label45
         '
@@ -928,7 +928,7 @@ Partial Class Form98
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 83
-        Me.Button3.Text = "حفظ"
+        Me.Button3.Text = "دليل الحسابات"
         '
         'Button4
         '
