@@ -994,7 +994,7 @@ Partial Class Form263
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 10
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث التالي"
         '
         'GroupBox22
         '
@@ -1740,7 +1740,7 @@ Partial Class Form263
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 61
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
@@ -3390,7 +3390,7 @@ Partial Class Form263
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "إغلاق"
+        Me.ButtonX1.Text = "تعديل كل الفواتير"
         '
         'ComboBox23
         '
