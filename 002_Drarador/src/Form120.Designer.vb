@@ -814,7 +814,7 @@ Partial Class Form120
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 2
-        Me.Button3.Text = "اختيار"
+        Me.Button3.Text = "إضافة"
         '
         'TextBox6
         '
