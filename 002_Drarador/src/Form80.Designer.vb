@@ -312,7 +312,7 @@ Partial Class Form80
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 14
-        Me.Button1.Text = "تحديث الأسعار"
+        Me.Button1.Text = "إضافة المحدد"
         '
         'GroupBox23
         '
@@ -434,7 +434,7 @@ Partial Class Form80
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 27
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث التالي"
         '
         'TextBox5
         '
@@ -751,7 +751,7 @@ Partial Class Form80
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "تحديث"
+        Me.ToolStripButton10.Text = "استيراد من Excel"
         '
         'ToolStripComboBox2
         '
