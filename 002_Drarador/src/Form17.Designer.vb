@@ -348,7 +348,7 @@ Partial Class Form17
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 28
-        Me.Label13.Text = "كل المستويات"
+        Me.Label13.Text = "المستوى الأول"
         '
         'Label11
         '
@@ -364,7 +364,7 @@ Partial Class Form17
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 30
-        Me.Label12.Text = "المستوى الأول"
+        Me.Label12.Text = "المستوى الثالث"
         '
         'Label14
         '
@@ -372,7 +372,7 @@ Partial Class Form17
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 31
-        Me.Label14.Text = ""
+        Me.Label14.Text = "المستوى الرابع"
         '
         'Label15
         '
@@ -380,7 +380,7 @@ Partial Class Form17
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 32
-        Me.Label15.Text = ""
+        Me.Label15.Text = "المستوى الخامس"
         '
         'ToolTip1
         '
