@@ -2960,7 +2960,7 @@ Partial Class Form103
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "إعادة الحفظ"
+        Me.ButtonX1.Text = "تعديل كل الفواتير"
         '
         'ComboBox23
         '

@@ -1123,7 +1123,7 @@ Partial Class Form130
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 49
-        Me.Label11.Text = "بحث"
+        Me.Label11.Text = "إنشاء حساب جديد"
         '
         'ComboBox19
         '

@@ -1553,7 +1553,7 @@ Partial Class Form251
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 57
-        Me.Button11.Text = "تحويل العملة"
+        Me.Button11.Text = "توزيع الخصم"
         '
         'Label18
         '
@@ -2935,7 +2935,7 @@ Partial Class Form251
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "تعديل الفواتير"
+        Me.ButtonX1.Text = "تعديل كل الفواتير"
         '
         'ComboBox23
         '

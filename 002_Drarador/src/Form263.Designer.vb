@@ -3729,7 +3729,7 @@ Partial Class Form263
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 229
-        Me.Label11.Text = "بحث"
+        Me.Label11.Text = "إنشاء حساب جديد"
         '
         'ProgressBar1
         '
