@@ -474,7 +474,7 @@ Partial Class Form14
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 31
-        Me.Label27.Text = "حفظ"
+        Me.Label27.Text = "إغلاق"
         '
         'Label26
         '
@@ -900,12 +900,12 @@ Partial Class Form14
         'MenuItem6
         '
         Me.MenuItem6.Index = 5
-        Me.MenuItem6.Text = "حفظ"
+        Me.MenuItem6.Text = "إغلاق"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 6
-        Me.MenuItem3.Text = "إلغاء"
+        Me.MenuItem3.Text = "إضافة حساب"
         '
         'MenuItem7
         '
@@ -1193,7 +1193,7 @@ Partial Class Form14
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 106
-        Me.Label60.Text = "إلغاء"
+        Me.Label60.Text = "إضافة الحساب"
         '
         'Label61
         '

@@ -249,7 +249,7 @@ Partial Class Form8
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 2
-        Me.Label84.Text = "بحث"
+        Me.Label84.Text = "إضافة"
         '
         'Label85
         '
@@ -281,7 +281,7 @@ Partial Class Form8
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 6
-        Me.Button21.Text = "بحث"
+        Me.Button21.Text = "إضافة"
         '
         'Button22
         '
@@ -671,7 +671,7 @@ Partial Class Form8
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 54
-        Me.Label51.Text = "طباعة السند"
+        Me.Label51.Text = "تجاهل وإضافة"
         '
         'Label52
         '
@@ -768,7 +768,7 @@ Partial Class Form8
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 66
-        Me.Button8.Text = "طباعة السند"
+        Me.Button8.Text = "تجاهل وإضافة"
         '
         'Button9
         '
@@ -992,7 +992,7 @@ Partial Class Form8
         'ToolStripMenuItem07
         '
         Me.ToolStripMenuItem07.Name = "ToolStripMenuItem07"
-        Me.ToolStripMenuItem07.Text = "حفظ"
+        Me.ToolStripMenuItem07.Text = "إغلاق"
         '
         'Label15
         '
@@ -1219,7 +1219,7 @@ Partial Class Form8
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 111
-        Me.Label27.Text = "حفظ"
+        Me.Label27.Text = "إغلاق"
         '
         'GroupBox2
         '
