@@ -2833,7 +2833,7 @@ Partial Class form253
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "إغلاق"
+        Me.ButtonX1.Text = "تطبيق"
         '
         'ComboBox23
         '
@@ -3275,7 +3275,7 @@ Partial Class form253
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 212
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
