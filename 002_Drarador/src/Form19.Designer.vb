@@ -788,7 +788,7 @@ Partial Class Form19
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "طباعة"
+        Me.ToolStripButton4.Text = "تصدير إلى Excel"
         '
         'ToolStripButton2
         '

@@ -1050,7 +1050,7 @@ Partial Class Form205
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 72
-        Me.Label8.Text = "المواد"
+        Me.Label8.Text = "المجموعات"
         '
         'ListBox1
         '
