@@ -982,7 +982,7 @@ Partial Class Form8
         'ToolStripMenuItem06
         '
         Me.ToolStripMenuItem06.Name = "ToolStripMenuItem06"
-        Me.ToolStripMenuItem06.Text = "حفظ التعديلات"
+        Me.ToolStripMenuItem06.Text = "تعديل كل السندات"
         '
         'ToolStripMenuItem04
         '
