@@ -719,7 +719,7 @@ Partial Class Form217
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 18
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث التالي"
         '
         'Panel3
         '

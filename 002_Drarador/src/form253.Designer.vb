@@ -2833,7 +2833,7 @@ Partial Class form253
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 0
-        Me.ButtonX1.Text = "تطبيق"
+        Me.ButtonX1.Text = "تعديل كل الفواتير"
         '
         'ComboBox23
         '
@@ -3596,7 +3596,7 @@ Partial Class form253
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 243
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث التالي"
         '
         'Panel5
         '
