@@ -1446,7 +1446,7 @@ Partial Class form253
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 67
-        Me.Button11.Text = "تحويل العملة"
+        Me.Button11.Text = "توزيع الخصم"
         '
         'Label18
         '
