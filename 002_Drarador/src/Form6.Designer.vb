@@ -314,7 +314,7 @@ Partial Class Form6
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 7
-        Me.Button15.Text = "الحسابات"
+        Me.Button15.Text = "موافق"
         '
         'Button16
         '
@@ -507,7 +507,7 @@ Partial Class Form6
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 31
-        Me.Button21.Text = "بحث"
+        Me.Button21.Text = "إضافة"
         '
         'Button22
         '
@@ -626,7 +626,7 @@ Partial Class Form6
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 46
-        Me.Label27.Text = "حفظ"
+        Me.Label27.Text = "حفظ وإغلاق"
         '
         'Label26
         '
@@ -765,7 +765,7 @@ Partial Class Form6
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 60
-        Me.Label35.Text = "الحسابات"
+        Me.Label35.Text = "موافق"
         '
         'Label34
         '
@@ -1071,12 +1071,12 @@ Partial Class Form6
         'ToolStripMenuItem06
         '
         Me.ToolStripMenuItem06.Name = "ToolStripMenuItem06"
-        Me.ToolStripMenuItem06.Text = "حفظ التعديلات"
+        Me.ToolStripMenuItem06.Text = "إعادة حفظ جميع السندات"
         '
         'ToolStripMenuItem07
         '
         Me.ToolStripMenuItem07.Name = "ToolStripMenuItem07"
-        Me.ToolStripMenuItem07.Text = "حفظ"
+        Me.ToolStripMenuItem07.Text = "حفظ وإغلاق"
         '
         'Label19
         '
@@ -1198,7 +1198,7 @@ Partial Class Form6
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 104
-        Me.Label16.Text = "الأول"
+        Me.Label16.Text = "الأخير"
         '
         'Label15
         '
@@ -1206,7 +1206,7 @@ Partial Class Form6
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 105
-        Me.Label15.Text = "السابق"
+        Me.Label15.Text = "الأول"
         '
         'Label14
         '
@@ -1214,7 +1214,7 @@ Partial Class Form6
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 106
-        Me.Label14.Text = "الأخير"
+        Me.Label14.Text = "التالي"
         '
         'Label13
         '
@@ -1222,7 +1222,7 @@ Partial Class Form6
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 107
-        Me.Label13.Text = "التالي"
+        Me.Label13.Text = "السابق"
         '
         'Label12
         '
@@ -1441,7 +1441,7 @@ Partial Class Form6
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 133
-        Me.Label60.Text = "إلغاء"
+        Me.Label60.Text = "إضافة"
         '
         'Label61
         '
@@ -1608,7 +1608,7 @@ Partial Class Form6
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 153
-        Me.Button3.Text = "إلغاء"
+        Me.Button3.Text = "إضافة"
         '
         'Button4
         '

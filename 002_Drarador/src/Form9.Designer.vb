@@ -250,7 +250,7 @@ Partial Class Form9
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 0
-        Me.Button15.Text = "مسح"
+        Me.Button15.Text = "موافق"
         '
         'Button16
         '
@@ -258,7 +258,7 @@ Partial Class Form9
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 1
-        Me.Button16.Text = "الحسابات"
+        Me.Button16.Text = "مسح"
         '
         'Button17
         '
@@ -596,7 +596,7 @@ Partial Class Form9
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 43
-        Me.Label60.Text = "إلغاء"
+        Me.Label60.Text = "إضافة"
         '
         'Label62
         '
@@ -755,7 +755,7 @@ Partial Class Form9
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 62
-        Me.Button3.Text = "إلغاء"
+        Me.Button3.Text = "إضافة"
         '
         'Button4
         '
@@ -1288,7 +1288,7 @@ Partial Class Form9
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 126
-        Me.Label38.Text = "مسح"
+        Me.Label38.Text = "موافق"
         '
         'Label39
         '
@@ -1296,7 +1296,7 @@ Partial Class Form9
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 127
-        Me.Label39.Text = "الحسابات"
+        Me.Label39.Text = "مسح"
         '
         'Label40
         '
@@ -1414,7 +1414,7 @@ Partial Class Form9
         'MenuItem9
         '
         Me.MenuItem9.Index = 1
-        Me.MenuItem9.Text = "تجاهل وتعديل"
+        Me.MenuItem9.Text = "إعادة حفظ جميع السندات"
         '
         'MenuItem1
         '
