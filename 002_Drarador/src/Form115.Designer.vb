@@ -694,7 +694,7 @@ Partial Class Form115
         Me.ButtonX2.Name = "ButtonX2"
         Me.ButtonX2.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX2.TabIndex = 19
-        Me.ButtonX2.Text = "مدير العملاء"
+        Me.ButtonX2.Text = "إرفاق صورة"
         '
         'ButtonX1
         '
@@ -702,7 +702,7 @@ Partial Class Form115
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX1.TabIndex = 20
-        Me.ButtonX1.Text = "إغلاق"
+        Me.ButtonX1.Text = "اختيار ملف"
         '
         'Label64
         '
@@ -1144,7 +1144,7 @@ Partial Class Form115
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 57
-        Me.Label11.Text = "بحث"
+        Me.Label11.Text = "حساب جديد"
         '
         'ProgressBar1
         '
@@ -1913,7 +1913,7 @@ Partial Class Form115
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 114
-        Me.Button5.Text = "تحديث الأسعار"
+        Me.Button5.Text = "بحث عن التالي"
         '
         'ComboBox10
         '
@@ -1974,7 +1974,7 @@ Partial Class Form115
         'ToolStripMenuItem25
         '
         Me.ToolStripMenuItem25.Name = "ToolStripMenuItem25"
-        Me.ToolStripMenuItem25.Text = "تحديث"
+        Me.ToolStripMenuItem25.Text = "إعادة حفظ جميع الفواتير"
         '
         'ToolStripMenuItem27
         '
