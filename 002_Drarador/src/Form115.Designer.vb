@@ -1144,7 +1144,7 @@ Partial Class Form115
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 57
-        Me.Label11.Text = "حساب جديد"
+        Me.Label11.Text = "إنشاء حساب جديد"
         '
         'ProgressBar1
         '
@@ -1913,7 +1913,7 @@ Partial Class Form115
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 114
-        Me.Button5.Text = "بحث عن التالي"
+        Me.Button5.Text = "بحث التالي"
         '
         'ComboBox10
         '
@@ -2083,7 +2083,7 @@ Partial Class Form115
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 122
-        Me.Button51.Text = "شراء الترخيص"
+        Me.Button51.Text = "الاتصال بنا"
         '
         'Label218
         '
