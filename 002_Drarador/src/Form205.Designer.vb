@@ -867,7 +867,7 @@ Partial Class Form205
         '
         'Column21
         '
-        Me.Column21.HeaderText = "التاريخ"
+        Me.Column21.HeaderText = "الوقت"
         Me.Column21.Name = "Column21"
         '
         'Column2
