@@ -703,7 +703,7 @@ Partial Class Form120
         '
         'Column17
         '
-        Me.Column17.HeaderText = "نوع الفاتورة"
+        Me.Column17.HeaderText = "نوع الضريبة"
         Me.Column17.Name = "Column17"
         '
         'Column10
@@ -733,7 +733,7 @@ Partial Class Form120
         '
         'Column9
         '
-        Me.Column9.HeaderText = "المندوب"
+        Me.Column9.HeaderText = "الرقم الضريبي"
         Me.Column9.Name = "Column9"
         '
         'Column15

@@ -297,12 +297,12 @@ Partial Class Form215
         '
         'DataGridViewTextBoxColumn12
         '
-        Me.DataGridViewTextBoxColumn12.HeaderText = "مصدر الفاتورة"
+        Me.DataGridViewTextBoxColumn12.HeaderText = "الفرع"
         Me.DataGridViewTextBoxColumn12.Name = "Column12"
         '
         'DataGridViewTextBoxColumn13
         '
-        Me.DataGridViewTextBoxColumn13.HeaderText = "البطاقة الائتمانية"
+        Me.DataGridViewTextBoxColumn13.HeaderText = "الرقم الضريبي"
         Me.DataGridViewTextBoxColumn13.Name = "Column13"
         '
         'DataGridViewTextBoxColumn14
