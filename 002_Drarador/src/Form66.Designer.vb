@@ -760,7 +760,7 @@
         '
         'Column15
         '
-        Me.Column15.HeaderText = "اسم المادة"
+        Me.Column15.HeaderText = "الوصف"
         Me.Column15.Name = "Column15"
         '
         'Column3
