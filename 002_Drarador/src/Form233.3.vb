@@ -284,7 +284,7 @@ Partial Public Class Form233
                 DataGridView1.Rows(r1_nd).Cells("Column5").Value = data_row3("bnumber")
                 DataGridView1.Rows(r1_nd).Cells("Column6").Value = data_row3("scubnum")
                 DataGridView1.Rows(r1_nd).Cells("Column7").Value = data_row3("amo")
-                ' A zero price, like a zero quantity below, is shown as a blank cell.
+                ' A zero free quantity (ppu3), like a zero quantity below, is shown as a blank cell.
                 If data_row3("ppu3") = 0 Then
                     DataGridView1.Rows(r1_nd).Cells("Column21").Value = ""
                 Else

@@ -161,7 +161,7 @@ Partial Class Form233
         '
         'Column21
         '
-        Me.Column21.HeaderText = "الكلفة"
+        Me.Column21.HeaderText = "الكمية المجانية"
         Me.Column21.Name = "Column21"
         '
         'Column8
