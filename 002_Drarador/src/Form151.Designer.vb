@@ -216,17 +216,17 @@ Partial Class Form151
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "المنشأة"
+        Me.ColumnHeader5.Text = "المتصل"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "المتصل"
+        Me.ColumnHeader6.Text = "المنشأة"
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = "رقم الاتصال"
+        Me.ColumnHeader7.Text = "رقم العقد"
         Me.ColumnHeader7.Width = 100
         '
         'ColumnHeader8
