@@ -1036,7 +1036,7 @@ Partial Class Form130
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column14
@@ -1091,12 +1091,12 @@ Partial Class Form130
         '
         'Column8
         '
-        Me.Column8.HeaderText = "الخصم"
+        Me.Column8.HeaderText = "عدد القطع"
         Me.Column8.Name = "Column8"
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "عدد القطع"
         Me.Column9.Name = "Column9"
         '
         'Column11
