@@ -688,7 +688,7 @@
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column7, Me.Column8, Me.Column10, Me.Column11, Me.Column14, Me.Column15, Me.Column6, Me.Column1, Me.Column16, Me.Column2, Me.Column17, Me.Column3, Me.Column4, Me.Column5, Me.Column9})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column6, Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5, Me.Column9, Me.Column7, Me.Column8, Me.Column10, Me.Column11, Me.Column14, Me.Column15, Me.Column16, Me.Column17})
         Me.DataGridView1.Location = New System.Drawing.Point(8, 527)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
@@ -696,37 +696,37 @@
         '
         'Column7
         '
-        Me.Column7.HeaderText = "رمز المادة"
+        Me.Column7.HeaderText = ""
         Me.Column7.Name = "Column7"
         '
         'Column8
         '
-        Me.Column8.HeaderText = "اسم المادة"
+        Me.Column8.HeaderText = ""
         Me.Column8.Name = "Column8"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الكمية"
+        Me.Column10.HeaderText = ""
         Me.Column10.Name = "Column10"
         '
         'Column11
         '
-        Me.Column11.HeaderText = "الوحدة"
+        Me.Column11.HeaderText = ""
         Me.Column11.Name = "Column11"
         '
         'Column14
         '
-        Me.Column14.HeaderText = "السعر"
+        Me.Column14.HeaderText = ""
         Me.Column14.Name = "Column14"
         '
         'Column15
         '
-        Me.Column15.HeaderText = "الإجمالي"
+        Me.Column15.HeaderText = ""
         Me.Column15.Name = "Column15"
         '
         'Column6
         '
-        Me.Column6.HeaderText = "المستودع"
+        Me.Column6.HeaderText = "رمز المادة"
         Me.Column6.Name = "Column6"
         '
         'Column1
