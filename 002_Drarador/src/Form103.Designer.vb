@@ -2228,7 +2228,7 @@ Partial Class Form103
         '
         'ColumnHeader51
         '
-        Me.ColumnHeader51.Text = "الإجمالي"
+        Me.ColumnHeader51.Text = "السعر بعد الخصم"
         Me.ColumnHeader51.Width = 100
         '
         'ColumnHeader31
@@ -3086,7 +3086,7 @@ Partial Class Form103
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column3
@@ -3331,7 +3331,7 @@ Partial Class Form103
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر بعد الخصم"
         Me.Column9.Name = "Column9"
         '
         'Column17
