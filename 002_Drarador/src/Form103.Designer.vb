@@ -3206,7 +3206,7 @@ Partial Class Form103
         '
         'Column20
         '
-        Me.Column20.HeaderText = "الوحدة العددية"
+        Me.Column20.HeaderText = "طريقة الإضافة"
         Me.Column20.Name = "Column20"
         '
         'Column24

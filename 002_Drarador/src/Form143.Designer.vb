@@ -1457,12 +1457,12 @@ Partial Class Form143
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر بعد الخصم"
         Me.Column9.Name = "Column9"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'DataGridViewTextBoxColumn1
@@ -1562,7 +1562,7 @@ Partial Class Form143
         '
         'Column20
         '
-        Me.Column20.HeaderText = "الوحدة الفرعية"
+        Me.Column20.HeaderText = "طريقة الإضافة"
         Me.Column20.Name = "Column20"
         '
         'Column24
@@ -1750,12 +1750,12 @@ Partial Class Form143
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Text = "الحد الأدنى"
+        Me.ColumnHeader18.Text = "الحد الأعلى"
         Me.ColumnHeader18.Width = 100
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Text = "الحد الأعلى"
+        Me.ColumnHeader19.Text = "الحد الأدنى"
         Me.ColumnHeader19.Width = 100
         '
         'ColumnHeader20
