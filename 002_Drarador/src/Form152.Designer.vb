@@ -534,7 +534,7 @@ Partial Public Class Form152
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "أيام الانتظار"
+        Me.ColumnHeader6.Text = "المتصل"
         Me.ColumnHeader6.Width = 100
         '
         'ListView3
@@ -756,12 +756,12 @@ Partial Public Class Form152
         '
         'ColumnHeader26
         '
-        Me.ColumnHeader26.Text = "المتصل"
+        Me.ColumnHeader26.Text = "المنشأة"
         Me.ColumnHeader26.Width = 100
         '
         'ColumnHeader27
         '
-        Me.ColumnHeader27.Text = "رقم الاتصال"
+        Me.ColumnHeader27.Text = "رقم العقد"
         Me.ColumnHeader27.Width = 100
         '
         'ColumnHeader28
@@ -771,12 +771,12 @@ Partial Public Class Form152
         '
         'ColumnHeader25
         '
-        Me.ColumnHeader25.Text = "الفني"
+        Me.ColumnHeader25.Text = "البلد"
         Me.ColumnHeader25.Width = 100
         '
         'ColumnHeader29
         '
-        Me.ColumnHeader29.Text = "الحالة"
+        Me.ColumnHeader29.Text = "المدينة"
         Me.ColumnHeader29.Width = 100
         '
         'ComboBoxEx2
