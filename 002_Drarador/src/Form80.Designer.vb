@@ -539,12 +539,12 @@ Partial Class Form80
         '
         'Column15
         '
-        Me.Column15.HeaderText = "الإجمالي"
+        Me.Column15.HeaderText = "البيان"
         Me.Column15.Name = "Column15"
         '
         'Column16
         '
-        Me.Column16.HeaderText = "الكمية"
+        Me.Column16.HeaderText = "الكمية الحالية"
         Me.Column16.Name = "Column16"
         '
         'Column2
@@ -554,7 +554,7 @@ Partial Class Form80
         '
         'Column3
         '
-        Me.Column3.HeaderText = "الكمية"
+        Me.Column3.HeaderText = "الوحدة"
         Me.Column3.Name = "Column3"
         '
         'Column4
