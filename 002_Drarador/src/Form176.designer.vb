@@ -1490,7 +1490,7 @@ Partial Class Form176
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر بعد الخصم"
         Me.Column9.Name = "Column9"
         '
         'Column29
@@ -1505,7 +1505,7 @@ Partial Class Form176
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column44
@@ -1550,7 +1550,7 @@ Partial Class Form176
         '
         'Column20
         '
-        Me.Column20.HeaderText = "الوحدة العددية"
+        Me.Column20.HeaderText = "طريقة الإضافة"
         Me.Column20.Name = "Column20"
         '
         'Column24
