@@ -172,7 +172,8 @@ Public Class FormEventsATests
     End Sub
 
     ' Form62 saves an item card; Form80 (opening stock), while the invoice options (Form72) show its item-code column
-    ' and take the first input language (a new company's user has neither), fills a line typed with the item's code.
+    ' and take the first input language (a new company's user has neither), fills a line typed with the item's code; an
+    ' item added from the picker (Button1) keeps the quantity typed on its line before (read at index 2).
     <Fact>
     Public Sub Form62_SavesTheItem_Form80_CellEndEdit_FillsTheLine()
         AddBranch("الرئيسي")
@@ -194,6 +195,14 @@ Public Class FormEventsATests
         TypeCell(f.DataGridView1, line, f.DataGridView1.Columns("Column7").Index, "A100")
         Assert.Equal("قلم", f.DataGridView1.Rows(line).Cells("Column1").Value)
         Assert.Equal(1, Val(f.DataGridView1.Rows(line).Cells("Column2").Value))
+        Dim picked = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells("Column7").Value) = "").Index
+        TypeCell(f.DataGridView1, picked, f.DataGridView1.Columns("Column2").Index, "5")
+        Dim item = f.ListView1.Items.Add("1")
+        item.SubItems.AddRange({"قلم", "", "A100"})
+        item.Selected = True
+        f.Button1.PerformClick()
+        Assert.Equal("قلم", f.DataGridView1.Rows(picked).Cells("Column1").Value)
+        Assert.Equal(5, Val(f.DataGridView1.Rows(picked).Cells("Column2").Value))
     End Sub
 
     ' Form74 (manufacturing) lists the items containing / starting with the text; Form66 (transfer) the item's stores.
