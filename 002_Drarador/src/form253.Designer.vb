@@ -753,7 +753,7 @@ Partial Class form253
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column4
@@ -788,7 +788,7 @@ Partial Class form253
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "الافرادي"
         Me.Column9.Name = "Column9"
         '
         'Column3
