@@ -1601,7 +1601,7 @@ Partial Class Form62
         resources.ApplyResources(Me.DataGridView2, "DataGridView2")
         Me.DataGridView2.BackgroundColor = System.Drawing.Color.Ivory
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column13, Me.Column14, Me.Column15, Me.Column33, Me.Column18, Me.Column41, Me.Column16, Me.Column17})
+        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column13, Me.Column14, Me.Column15, Me.Column33, Me.Column18, Me.Column16, Me.Column17, Me.Column41})
         Me.DataGridView2.MultiSelect = False
         Me.DataGridView2.Name = "DataGridView2"
         Me.DataGridView2.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
