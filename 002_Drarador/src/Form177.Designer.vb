@@ -779,7 +779,7 @@ Partial Class Form177
         '
         'Column8
         '
-        Me.Column8.HeaderText = "الخصم"
+        Me.Column8.HeaderText = "الإجمالي"
         Me.Column8.Name = "Column8"
         '
         'Column17
@@ -799,17 +799,17 @@ Partial Class Form177
         '
         'Column27
         '
-        Me.Column27.HeaderText = "أدنى سعر بيع"
+        Me.Column27.HeaderText = "الكمية العددية"
         Me.Column27.Name = "Column27"
         '
         'Column28
         '
-        Me.Column28.HeaderText = "معامل التحويل"
+        Me.Column28.HeaderText = "الوحدة العددية"
         Me.Column28.Name = "Column28"
         '
         'Column29
         '
-        Me.Column29.HeaderText = "الإجمالي بدون الضريبة"
+        Me.Column29.HeaderText = "الوحدة العددية"
         Me.Column29.Name = "Column29"
         '
         'Column26
