@@ -135,7 +135,7 @@ Partial Class Form35
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column3, Me.Column5, Me.Column6, Me.Column22, Me.Column7, Me.Column8, Me.Column9, Me.Column18, Me.Column19, Me.Column10, Me.Column12, Me.Column13, Me.Column14, Me.Column20, Me.Column11, Me.Column17, Me.Column1, Me.Column21, Me.Column15, Me.Column16, Me.Column23, Me.Column2, Me.Column4})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column2, Me.Column4, Me.Column3, Me.Column5, Me.Column6, Me.Column22, Me.Column7, Me.Column21, Me.Column8, Me.Column9, Me.Column18, Me.Column19, Me.Column10, Me.Column12, Me.Column13, Me.Column14, Me.Column20, Me.Column11, Me.Column15, Me.Column16, Me.Column17, Me.Column1, Me.Column23})
         Me.DataGridView1.Location = New System.Drawing.Point(8, 239)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
