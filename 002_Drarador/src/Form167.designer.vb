@@ -1451,7 +1451,7 @@ Partial Class Form167
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر بعد الخصم"
         Me.Column9.Name = "Column9"
         '
         'Column29
@@ -1466,7 +1466,7 @@ Partial Class Form167
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column44

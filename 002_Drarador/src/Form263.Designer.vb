@@ -823,7 +823,7 @@ Partial Class Form263
         '
         'Column9
         '
-        Me.Column9.HeaderText = "الإجمالي"
+        Me.Column9.HeaderText = "السعر بعد الخصم"
         Me.Column9.Name = "Column9"
         '
         'Column29
@@ -838,7 +838,7 @@ Partial Class Form263
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column44
