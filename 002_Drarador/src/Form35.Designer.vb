@@ -183,12 +183,12 @@ Partial Class Form35
         '
         'Column19
         '
-        Me.Column19.HeaderText = "الإجمالي"
+        Me.Column19.HeaderText = "السعر بعد الخصم"
         Me.Column19.Name = "Column19"
         '
         'Column10
         '
-        Me.Column10.HeaderText = "الإجمالي مع الضريبة"
+        Me.Column10.HeaderText = "الإجمالي"
         Me.Column10.Name = "Column10"
         '
         'Column12
