@@ -1042,7 +1042,7 @@ Partial Class Form263
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Text = "الكمية المستهلكة"
+        Me.ColumnHeader12.Text = "الرصيد"
         Me.ColumnHeader12.Width = 100
         '
         'Button8
