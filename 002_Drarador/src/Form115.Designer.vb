@@ -651,7 +651,7 @@ Partial Class Form115
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "الحساب"
+        Me.ColumnHeader5.Text = "الرقم الضريبي"
         Me.ColumnHeader5.Width = 100
         '
         'ColumnHeader6
