@@ -4,6 +4,8 @@ Partial Public Class Form77
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents DataGridView4 As System.Windows.Forms.DataGridView
+    Friend WithEvents Column53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column54 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column30 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column50 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column51 As System.Windows.Forms.DataGridViewTextBoxColumn
