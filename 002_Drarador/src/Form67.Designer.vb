@@ -1331,7 +1331,7 @@ Partial Class Form67
         '
         'Column12
         '
-        Me.Column12.HeaderText = "الإجمالي بعد التخفيض"
+        Me.Column12.HeaderText = "الإجمالي قبل التخفيض"
         Me.Column12.Name = "Column12"
         '
         'Column17
@@ -1356,7 +1356,7 @@ Partial Class Form67
         '
         'Column14
         '
-        Me.Column14.HeaderText = "رمز المادة"
+        Me.Column14.HeaderText = "رصيد المستودع"
         Me.Column14.Name = "Column14"
         '
         'Column20
