@@ -283,7 +283,7 @@
         '
         'Column12
         '
-        Me.Column12.HeaderText = "ملاحظات"
+        Me.Column12.HeaderText = "خصم الشراء"
         Me.Column12.Name = "Column12"
         '
         'TextBox1
@@ -460,7 +460,7 @@
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "الوصف"
+        Me.ColumnHeader5.Text = "الوحدة"
         Me.ColumnHeader5.Width = 100
         '
         'ListView1
@@ -486,7 +486,7 @@
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "الوصف"
+        Me.ColumnHeader6.Text = "الوحدة"
         Me.ColumnHeader6.Width = 100
         '
         'ProgressBar1
