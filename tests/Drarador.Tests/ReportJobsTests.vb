@@ -64,6 +64,55 @@ Public Class ReportJobsTests
                     End Sub)
     End Sub
 
+    ' Stores > item movement (Form35) with the previous balance asked for: the opening row shows its date under
+    ' "التاريخ", its balance under "الرصيد" and the item's unit under "وحدة الرصيد" (the grid's order put the date
+    ' under the kind and the balance under the store).
+    <Fact>
+    Public Sub TheOpeningRowIsShownUnderItsHeaders()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        If Rows("select * from treetable where anumber = '5131'").Count = 0 Then
+                            Dim tree = Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201"))
+                            Ctl(Of TextBox)(tree, "TextBox1").Text = "5131"
+                            Ctl(Of TextBox)(tree, "TextBox2").Text = "C51 مبيعات"
+                            Ctl(Of ComboBox)(tree, "ComboBox1").Text = "متاجرة"
+                            Ctl(Of RadioButton)(tree, "RadioButton6").Checked = True
+                            Tool(tree, "ToolStripButton2").PerformClick()
+                            tree.Close()
+                        End If
+                        If Rows("select * from treetable1 where mnumber = 'C51M'").Count = 0 Then
+                            Dim card = Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
+                            Ctl(Of TextBox)(card, "TextBox5").Text = "Main"
+                            Tool(card, "ToolStripButton7").PerformClick()
+                            Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+                            For Each a In {"TextBox19|C51M", "TextBox18|C51 حبر", "TextBox39|5131", "TextBox14|1", "TextBox15|1", "TextBox46|10", "TextBox28|1"}
+                                Ctl(Of TextBox)(card, a.Split("|"c)(0)).Text = a.Split("|"c)(1)
+                            Next
+                            Ctl(Of RadioButton)(card, "RadioButton1").Checked = True
+                            Ctl(Of ComboBox)(card, "ComboBox1").Text = "قطعة"
+                            Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+                            Tool(card, "ToolStripButton7").PerformClick()
+                            card.Close()
+                        End If
+                        Dim r = Opened("Form35", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0602"))
+                        Ctl(Of TextBox)(r, "TextBox1").Text = "C51 حبر"
+                        Dim items = Ctl(Of ListView)(r, "ListView2")
+                        Assert.True(items.Items.Count > 0, String.Join(" | ", boxes.Texts))
+                        items.Items(0).Selected = True
+                        Raise(items, "OnDoubleClick", EventArgs.Empty)
+                        Application.DoEvents()
+                        Ctl(Of CheckBox)(r, "CheckBox4").Checked = True
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Dim g = Ctl(Of DataGridView)(r, "DataGridView1")
+                        Assert.True(g.Rows.Count > 0, String.Join(" | ", boxes.Texts))
+                        Dim row = g.Rows(0)
+                        Assert.Equal("التاريخ", g.Columns(0).HeaderText)
+                        Assert.Equal(Format(Ctl(Of DateTimePicker)(r, "DateTimePicker1").Value.AddDays(-1), "yyyy/MM/dd"), CStr(row.Cells("Column2").Value))
+                        Assert.Equal("0", CStr(row.Cells("Column14").Value))
+                        Assert.Equal(Ctl(Of Label)(r, "Label3").Text, CStr(row.Cells("Column20").Value))
+                    End Sub)
+    End Sub
+
     ' Stores > items profit and loss: run with the options it opens with, it lists the item's sale.
     <Fact>
     Public Sub TheItemsProfitListsTheSaleWithTheOptionsItOpensWith()
