@@ -226,7 +226,7 @@ Public Class Form47
             Next i
             ll3 = mdebt - mcredit
             If ll3 <> 0 Then
-                insert_record("mmprofit", mm, acount, " ", ll3)
+                insert_record("mpro", mm, acount, " ", ll3)
             End If
         End If
     End Sub
