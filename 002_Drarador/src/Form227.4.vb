@@ -3,7 +3,8 @@ Partial Public Class Form227
 
     ''' <summary>
     ''' Counts the filled rows of DataGridView1 into cr11 (-1 when none), as the account
-    ''' statement screens do before they print.
+    ''' statement screens do before they print. Rows are counted by their date (Column1), which
+    ''' every row has; the invoice source in cell 0 is blank for the sales invoices.
     ''' </summary>
     Public Sub lap_datagridveiw1()
 
@@ -11,7 +12,7 @@ Partial Public Class Form227
 
             cr11 = -1
             For X = 0 To 1000000000
-                If DataGridView1.Rows(X).Cells(0).Value = "" Then
+                If DataGridView1.Rows(X).Cells("Column1").Value = "" Then
                     Exit For
                 Else
 
