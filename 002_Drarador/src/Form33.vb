@@ -579,11 +579,12 @@ Public Class Form33
                     data_row = data_set.Tables(0).Rows(i)
                     Dim yammanh As Decimal
                     ' A diskind of 0 means the discount is an amount. Any other value means it is
-                    ' a percent of bill2: discount 5 on a bill2 of 2000 gives 100.
+                    ' a percent of bill2: discount 5 on a bill2 of 2000 gives 100. bill2 is read
+                    ' with Val, as the sales invoices save their Column21 text there (often "").
                     If Val(data_row("diskind")) = 0 Then
                         yammanh = Val(data_row("discount"))
                     Else
-                        yammanh = Val(data_row("discount")) * data_row("bill2") / 100
+                        yammanh = Val(data_row("discount")) * Val(data_row("bill2")) / 100
                     End If
 
                     rb += 1
