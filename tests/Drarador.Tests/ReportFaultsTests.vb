@@ -1,0 +1,202 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+' Issue 37: reports run on a company whose accounts (37xx), invoice options, item R37 "Ink37", cash sales invoice of 3
+' and rent voucher of 40 were made through the program's screens.
+<Collection("program")>
+Public Class ReportFaultsTests
+    Private ReadOnly program As ProgramFixture
+    Private Shared prepared As Boolean
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Account reports > most profitable accounts, profit-and-loss accounts: the rent account's net is shown (it was
+    ' written to mmprofit while the screen reads mpro).
+    <Fact>
+    Public Sub TheMostProfitableAccountsShowAProfitAndLossAccount()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form47", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0707"))
+                        Ctl(Of RadioButton)(r, "RadioButton2").Checked = True
+                        Raise(Ctl(Of Label)(r, "Label3"), "OnClick", EventArgs.Empty)
+                        Dim shown = CType(Ctl(Of DataGrid)(r, "DataGrid1").DataSource, DataTable)
+                        Dim row = shown.Rows.Cast(Of DataRow)().Single(Function(x) CStr(x("acount1")).EndsWith("-3741"))
+                        Assert.Equal(40, Val(row("netpro")))
+                    End Sub)
+    End Sub
+
+    ' Account reports > output VAT review: Print stages the grid's invoice row, whose invoice-source cell is blank.
+    <Fact>
+    Public Sub TheOutputVatPrintStagesTheInvoiceRows()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form227", Sub() ProgramFixture.ClickMenu(f, "ButtonItem116"))
+                        Ctl(Of DateTimePicker)(r, "DateTimePicker1").Value = Today
+                        Ctl(Of DateTimePicker)(r, "DateTimePicker2").Value = Today
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Using New PrintDialogs
+                            Opened("Form76", Sub() Tool(r, "ToolStripButton2").PerformClick())
+                        End Using
+                        Assert.Contains(Rows("select * from caltevik"), Function(x) x.ItemArray.Contains(Format(Today, "yyyy/MM/dd")))
+                    End Sub)
+    End Sub
+
+    ' Account reports > account statement of the cash account: the sales invoice's item line follows its entry (the
+    ' percent discount multiplied the line's bill2, the blank colour, and threw).
+    <Fact>
+    Public Sub TheAccountStatementListsTheInvoiceLine()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form33", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0703"))
+                        Dim box = Ctl(Of TextBox)(r, "TextBox1")
+                        box.Text = "الصندوق37  -3731"
+                        Raise(box, "OnLeave", EventArgs.Empty)
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Dim shown = CType(Ctl(Of DataGrid)(r, "DataGrid1").DataSource, DataTable)
+                        Assert.Contains(shown.Rows.Cast(Of DataRow)(), Function(x) CStr(x("declaration")).EndsWith("R37") AndAlso Val(x("amo")) = 3)
+                        Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("Conversion"))
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Once: the report headers (the report wizard), the accounts, the invoice options' accounts (saved), the item card,
+    ''' a cash sales invoice of 3 and a journal voucher of 40 from the cash account to rent, as a user makes them.
+    ''' </summary>
+    Private Function Prepare() As Form1
+        Dim f = program.MainForm()
+        If prepared Then Return f
+        prepared = True
+        WithScreens(Sub(boxes)
+                        Dim picture = f.Controls.Find("PictureBox3", True).Single()
+                        Opened("Form69", Sub() Raise(picture, "OnDoubleClick", EventArgs.Empty)).Close()
+                        For Each a In {"3701|مبيعات37|متاجرة", "3703|الحسم الممنوح37|أرباح وخسائر", "3706|نقل المبيعات37|أرباح وخسائر",
+                                       "3731|الصندوق37|ميزانية", "3732|العملاء37|ميزانية", "3707|بضاعة أول مدة37|متاجرة", "3741|إيجار37|أرباح وخسائر"}
+                            Dim p = a.Split("|"c)
+                            Dim tree = Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201"))
+                            Ctl(Of TextBox)(tree, "TextBox1").Text = p(0)
+                            Ctl(Of TextBox)(tree, "TextBox2").Text = p(1)
+                            Ctl(Of ComboBox)(tree, "ComboBox1").Text = p(2)
+                            Ctl(Of RadioButton)(tree, "RadioButton6").Checked = True
+                            Tool(tree, "ToolStripButton2").PerformClick()
+                            tree.Close()
+                        Next
+                        Dim settings = Opened("Form72", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1302"))
+                        For Each a In {"TextBox11|مبيعات37  -3701", "TextBox12|الحسم الممنوح37  -3703", "TextBox15|نقل المبيعات37  -3706",
+                                       "TextBox16|الصندوق37  -3731", "TextBox17|العملاء37  -3732", "TextBox36|بضاعة أول مدة37  -3707"}
+                            Dim p = a.Split("|"c)
+                            Dim box = Ctl(Of TextBox)(settings, p(0))
+                            box.Text = p(1)
+                            Raise(box, "OnLeave", EventArgs.Empty)
+                        Next
+                        Raise(Ctl(Of Label)(settings, "Label7"), "OnClick", EventArgs.Empty)
+                        settings.Close()
+                        Dim card = Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
+                        Ctl(Of TextBox)(card, "TextBox5").Text = "Main"
+                        Tool(card, "ToolStripButton7").PerformClick()
+                        Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+                        For Each a In {"TextBox19|R37", "TextBox18|Ink37", "TextBox39|3701", "TextBox14|1", "TextBox15|1", "TextBox46|10", "TextBox28|1"}
+                            Dim p = a.Split("|"c)
+                            Ctl(Of TextBox)(card, p(0)).Text = p(1)
+                        Next
+                        Ctl(Of RadioButton)(card, "RadioButton1").Checked = True
+                        Ctl(Of ComboBox)(card, "ComboBox1").Text = "قطعة"
+                        Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+                        Tool(card, "ToolStripButton7").PerformClick()
+                        card.Close()
+                        Dim invoice = Opened("Form263", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0402"))
+                        Ctl(Of ComboBox)(invoice, "ComboBox1").SelectedItem = "نقدي"
+                        Dim grid = Ctl(Of DataGridView)(invoice, "DataGridView1")
+                        Edit(grid, 0, "Column1", "R37")
+                        Edit(grid, 0, "Column3", "3")
+                        Tool(invoice, "ToolStripButton2").PerformClick()
+                        invoice.Close()
+                        Dim voucher = Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301"))
+                        Dim lines = Ctl(Of DataGridView)(voucher, "DataGridView1")
+                        Edit(lines, 0, "Column8", "3741")
+                        Edit(lines, 0, "Column1", "40")
+                        Edit(lines, 1, "Column8", "3731")
+                        Edit(lines, 1, "Column2", "40")
+                        Ctl(Of TextBox)(voucher, "TextBox1").Text = "rent37"
+                        Tool(voucher, "ToolStripButton2").PerformClick()
+                    End Sub)
+        Return f
+    End Function
+
+    ''' <summary>Types the text into the grid's cell, as a user does.</summary>
+    Private Shared Sub Edit(g As DataGridView, row As Integer, column As String, text As String)
+        g.CurrentCell = g.Rows(row).Cells(column)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ''' <summary>Runs the steps with the message boxes answered OK, then closes every screen they left open.</summary>
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>The form of that class the action opens.</summary>
+    Private Shared Function Opened(name As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Return Application.OpenForms.Cast(Of Form)().Except(before).Single(Function(x) x.GetType().Name = name)
+    End Function
+
+    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Tool(f As Form, name As String) As ToolStripItem
+        Return AllControls(f).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).Single(Function(i) i.Name = name)
+    End Function
+
+    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
+        Return CType(f.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grandchild As Control In AllControls(child)
+                Yield grandchild
+            Next
+        Next
+    End Function
+
+    ''' <summary>Cancels the print dialog the print opens.</summary>
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
+End Class
