@@ -17,8 +17,8 @@ Partial Public Class Form8
         Try
             Dim acom As String
 
-            ' row2 holds the column index. Column 0 is the amount, 1 the account name, 2 the value
-            ' from get_nun and 3 a fixed text.
+            ' row2 holds the column index. Column 0 is the amount, 1 the account name and 2 the
+            ' statement, the three columns of the grid that the save reads.
             Dim row2 As Integer = DataGrid1.CurrentCell.ColumnNumber
             Dim rowNumber As Integer = DataGrid1.CurrentCell.RowNumber
             updat = 1
@@ -79,15 +79,11 @@ Partial Public Class Form8
                 Dim dv_acount As New DataView(dt_acount)
                 Dim count As Integer = dataset_acount.Tables("treetable").Rows.Count - 1
                 ListBox1.Items.Clear()
-                ' A single match fills the account, the get_nun value and the fixed column-3 text,
-                ' then loads that account's balance.
+                ' A single match fills the account, then loads that account's balance.
                 If count = 0 Then
                     data_row = dataset_acount.Tables("treetable").Rows(count)
                     DataGrid1(rowNumber, 1) = data_row("acom")
-                    DataGrid1(rowNumber, 2) = get_nun(data_row("acom"))
                     bayan(data_row("acom"))
-                    ' The fixed text stored in column 3 for every filled row.
-                    DataGrid1(rowNumber, 3) = "دفعة"
                     new_balance(data_row("acom"))
                     DataGrid1.Focus()
 
@@ -153,9 +149,7 @@ Partial Public Class Form8
                 If count = 0 Then
                     data_row = dataset_acount.Tables("treetable").Rows(count)
                     DataGrid1(rowNumber, 1) = data_row("acom")
-                    DataGrid1(rowNumber, 2) = get_nun(data_row("acom"))
                     bayan(data_row("acom"))
-                    DataGrid1(rowNumber, 3) = "دفعة"
                     new_balance(data_row("acom"))
                     DataGrid1.Focus()
                     DataGrid1.CurrentCell = New DataGridCell(rowNumber, 1)
@@ -221,9 +215,7 @@ Partial Public Class Form8
                     If count = 0 Then
                         data_row = dataset_acount.Tables("treetable").Rows(count)
                         DataGrid1(rowNumber, 1) = data_row("acom")
-                        DataGrid1(rowNumber, 2) = get_nun(data_row("acom"))
                         bayan(data_row("acom"))
-                        DataGrid1(rowNumber, 3) = "دفعة"
                         new_balance(data_row("acom"))
                         DataGrid1.Focus()
 
@@ -399,30 +391,6 @@ Partial Public Class Form8
         End If
         m_OrderBy = order_by_clause.Trim()
     End Sub
-
-    ''' <summary>
-    ''' Returns the taa01 of the last row for taa02 = t1 in taa01 order, passed through Val, so
-    ''' "0042" comes back as "42". No match returns "". After a caught error nothing is returned, so
-    ''' the caller gets Nothing.
-    ''' </summary>
-    Public Function get_nun(ByVal t1 As String)
-        Dim nu As String = ""
-        Try
-            strSQL5 = "select * from drarador004 where taa02 = @taa02 order by taa01"
-            data_adapter5 = New SqlDataAdapter(strSQL5, CSUD)
-            data_adapter5.SelectCommand.Parameters.AddWithValue("@taa02", If(t1, ""))
-            data_set5 = New DataSet
-            data_adapter5.Fill(data_set5)
-            kk5 = data_set5.Tables(0).Rows.Count - 1
-            If kk5 >= 0 Then
-                data_row5 = data_set5.Tables(0).Rows.Item(kk5)
-                nu = Val(data_row5.Item("taa01"))
-            End If
-            Return nu
-        Catch ex As Exception
-            MsgBox(ex.Message, 48, "DorroRio - A2478")
-        End Try
-    End Function
 
     Private Sub get_number(ByVal table_name As String)
         Try

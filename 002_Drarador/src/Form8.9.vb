@@ -122,8 +122,8 @@ Partial Public Class Form8
     End Sub
 
     ''' <summary>
-    ''' Takes the chosen account into the current row as the receipt screens do: the account, its
-    ''' get_nun value, the fixed column-3 text and its balance, then moves to column 2.
+    ''' Takes the chosen account into the current row and loads its balance, then moves to column
+    ''' 2, the statement.
     ''' </summary>
     Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
         Dim mouse_e As System.Windows.Forms.MouseEventArgs
@@ -131,9 +131,7 @@ Partial Public Class Form8
             Dim x As Integer = DataGrid1.CurrentCell.ColumnNumber
             Dim rowNumber As Integer = DataGrid1.CurrentCell.RowNumber
             DataGrid1(rowNumber, 1) = ListBox1.SelectedItem
-            DataGrid1(rowNumber, 2) = get_nun(ListBox1.SelectedItem)
             bayan(ListBox1.SelectedItem)
-            DataGrid1(rowNumber, 3) = "دفعة"
             new_balance(ListBox1.SelectedItem)
             ' mouse_e is never assigned, so Label47_MouseMove receives Nothing as its event args.
             Label47_MouseMove(sender, mouse_e)

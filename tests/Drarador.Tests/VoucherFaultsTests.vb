@@ -1,0 +1,111 @@
+Imports System.Data.SqlClient
+
+' Issue 35: accounts and vouchers faults (receipt lines, instalment receipt's new row, opening entry's date,
+' the service transaction's client debit, instalment card on a full account name).
+<Collection("program")>
+Public Class VoucherFaultsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Vouchers > receipt voucher (Form8): a line's statement typed after its account stays and is saved with
+    ' the line, with no message on entering the statement cell.
+    <Fact>
+    Public Sub AReceiptLineKeepsItsStatement()
+        Dim f = Company()
+        Dim a = Account("3501")
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form8", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0303")), Form8)
+                        Dim shown = boxes.Texts.Count
+                        Click(v.Label26)
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "70")
+                        Edit(v.DataGrid1, 0, 1, a)
+                        Edit(v.DataGrid1, 0, 2, "B35 receipt")
+                        v.DataGrid1.CurrentCell = New DataGridCell(0, 0)
+                        Application.DoEvents()
+                        Click(v.Label21)
+                        Click(v.Label51)
+                        Assert.True(boxes.Texts.Count = shown AndAlso
+                                    Rows("select * from bond2 where acount = '" & a & "' and credit = '70' and declaration = 'B35 receipt'").Count = 1,
+                                    String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' The accounts 3501..3506 (3506 a cash box) added in the accounts tree (Form113), and a box chosen in the
+    ' voucher options (Form109) when none is.
+    Private Function Company() As Form1
+        Dim f = program.MainForm()
+        For Each n In {"3501", "3502", "3503", "3504", "3505", "3506"}
+            If Rows("select * from treetable where anumber = '" & n & "'").Count = 0 Then
+                WithScreens(Sub(boxes)
+                                Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                t.ToolStripButton1.PerformClick()
+                                t.TextBox1.Text = n : t.TextBox2.Text = "B35 " & n : t.ComboBox1.Text = "ميزانية"
+                                If n = "3506" Then t.RadioButton8.Checked = True
+                                t.ToolStripButton2.PerformClick()
+                            End Sub)
+            End If
+        Next
+        If get_box = "" Then
+            WithScreens(Sub(boxes)
+                            Dim o = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
+                            o.ComboBox5.SelectedItem = "B35 3506  -3506"
+                            o.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Return f
+    End Function
+
+    Private Shared Function Account(n As String) As String
+        Return CStr(Rows("select * from treetable where anumber = '" & n & "'").Single()("acom"))
+    End Function
+
+    ''' <summary>Types the text into the grid's cell through its edit box, as a user does.</summary>
+    Private Shared Sub Edit(g As DataGrid, row As Integer, col As Integer, text As String)
+        g.CurrentCell = New DataGridCell(row, col)
+        Application.DoEvents()
+        Dim box = CType(g.TableStyles(0).GridColumnStyles(col), DataGridTextBoxColumn).TextBox
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(box, {New KeyPressEventArgs(text(0))})
+        box.Text = text
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a label that serves as a button, as a user does.</summary>
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
