@@ -105,8 +105,9 @@ Partial Public Class Form90
             ListBox8.Items.Clear()
             Dim gak1, gak2, cur1, cur2, amount4, ori1 As Decimal
             Dim kk As Integer
+            ' The blank new row at the end (no account) is not a line, as in Label63's save.
             Try
-                DataGrid1.Item(lin, 1).ToString()
+                If DataGrid1.Item(lin, 1).ToString() = "" Then lin = lin - 1
             Catch gg As Exception
                 lin = lin - 1
             End Try

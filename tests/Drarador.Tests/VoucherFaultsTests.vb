@@ -35,6 +35,37 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Instalments > instalment receipt (Form90): with the cursor moved on to the blank new row after the line,
+    ' the receipt saves its line and does not ask for a card number for the blank row.
+    <Fact>
+    Public Sub AnInstalmentReceiptSavesWithTheBlankNewRow()
+        Dim f = Company()
+        Dim a = Account("3502")
+        WithScreens(Sub(boxes)
+                        If Rows("select * from drarador004 where taa02 = '" & a & "'").Count = 0 Then
+                            Dim card = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                            card.TextBox4.Text = a : card.TextBox14.Text = "900"
+                            card.ToolStripButton2.PerformClick()
+                            card.Close()
+                        End If
+                        Dim shown = boxes.Texts.Count
+                        Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "90")
+                        Edit(v.DataGrid1, 0, 1, a)
+                        v.DataGrid1.CurrentCell = New DataGridCell(0, 2)
+                        Application.DoEvents()
+                        v.DataGrid1.CurrentCell = New DataGridCell(1, 0)
+                        Application.DoEvents()
+                        Click(v.Label21)
+                        Click(v.Label51)
+                        Assert.True(boxes.Texts.Count = shown AndAlso
+                                    Rows("select * from drarador005 where acount = '" & a & "' and credit = '90'").Count = 1,
+                                    String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' The accounts 3501..3506 (3506 a cash box) added in the accounts tree (Form113), and a box chosen in the
     ' voucher options (Form109) when none is.
     Private Function Company() As Form1
