@@ -66,6 +66,37 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Vouchers > opening entry (Form98, currencies on): a saved opening entry opens with no date message, its
+    ' lines shown again.
+    <Fact>
+    Public Sub TheOpeningEntryOpensWithItsLines()
+        Dim f = Company()
+        Dim was = aml
+        aml = 1
+        Try
+            WithScreens(Sub(boxes)
+                            If Rows("select * from bond1 where bon4 = 'k2'").Count = 0 Then
+                                Dim n = CType(Opened("Form98", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0302")), Form98)
+                                n.DataGrid1.Focus()
+                                Application.DoEvents()
+                                Edit(n.DataGrid1, 0, 0, "500")
+                                Edit(n.DataGrid1, 1, 1, "500")
+                                n.DataGrid1.CurrentCell = New DataGridCell(1, 5)
+                                Application.DoEvents()
+                                Click(n.Label10)
+                                n.Button8.PerformClick()
+                                n.Close()
+                            End If
+                            Dim shown = boxes.Texts.Count
+                            Dim v = CType(Opened("Form98", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0302")), Form98)
+                            Assert.True(boxes.Texts.Count = shown AndAlso v.BindingContext(v.DataGrid1.DataSource).Count = Rows("select * from bond1 where bon4 = 'k2'").Count,
+                                        String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            aml = was
+        End Try
+    End Sub
+
     ' The accounts 3501..3506 (3506 a cash box) added in the accounts tree (Form113), and a box chosen in the
     ' voucher options (Form109) when none is.
     Private Function Company() As Form1
