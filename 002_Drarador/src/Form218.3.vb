@@ -42,6 +42,14 @@ Partial Public Class Form218
             ' runs.
             DataGridView1.EndEdit()
             lap_datagridveiw1()
+            ' Label31, the client's debit, is what the client owes after the payment in TextBox15, as
+            ' Form117 works it out: the fees, insurance, inspection, professional fees and grid lines
+            ' that the save credits.
+            Dim total As Decimal = Val(TextBox8.Text.Trim) + Val(TextBox9.Text.Trim) + Val(TextBox12.Text.Trim) + Val(TextBox10.Text.Trim)
+            For r As Integer = 0 To cr11
+                total = total + Val(DataGridView1.Item(0, r).Value & "")
+            Next
+            Label31.Text = CDbl((total - Val(TextBox15.Text.Trim)).ToString(countn))
             ' "/" is replaced by the current culture's date separator, and the year follows that
             ' culture's calendar, so this string can differ between machines.
             dtt1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")

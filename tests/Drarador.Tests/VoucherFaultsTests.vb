@@ -97,6 +97,31 @@ Public Class VoucherFaultsTests
         End Try
     End Sub
 
+    ' Modules > service transactions (Form218): the client's debit is what the fees, insurance, inspection and
+    ' lines come to less the payment, so the journal entry balances (100 + 50 + 25 + 40 - 30 = 185).
+    <Fact>
+    Public Sub AServiceTransactionDebitsTheClientWhatIsLeft()
+        Dim f = Company()
+        Dim a = Account("3503")
+        Transaction(f, a)
+        Assert.Equal(1, Rows("select * from bond1 where acount = '" & a & "' and debt = '185' and declaration like 'B35%'").Count)
+    End Sub
+
+    ' A Form218 transaction for the client a: fees 100, insurance 50, inspection 25, a line of 40, payment 30.
+    Private Sub Transaction(f As Form1, a As String)
+        Dim b = Account("3505")
+        WithScreens(Sub(boxes)
+                        Dim t = CType(Opened("Form218", Sub() ProgramFixture.ClickMenu(f, "ButtonItem111")), Form218)
+                        t.ToolStripButton1.PerformClick()
+                        t.TextBox13.Text = a : t.ComboBox8.Text = "B35"
+                        t.ComboBox1.Text = b : t.ComboBox2.Text = b : t.ComboBox10.Text = b : t.ComboBox3.Text = b
+                        t.TextBox8.Text = "100" : t.TextBox9.Text = "50" : t.TextBox12.Text = "25"
+                        t.DataGridView1.Item(0, 0).Value = "40" : t.DataGridView1.Item(1, 0).Value = b : t.DataGridView1.Item(2, 0).Value = "B35"
+                        t.ComboBox4.Text = b : t.TextBox15.Text = "30"
+                        t.ToolStripButton2.PerformClick()
+                    End Sub)
+    End Sub
+
     ' The accounts 3501..3506 (3506 a cash box) added in the accounts tree (Form113), and a box chosen in the
     ' voucher options (Form109) when none is.
     Private Function Company() As Form1
