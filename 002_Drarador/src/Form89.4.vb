@@ -301,8 +301,10 @@ Partial Public Class Form89
             data_adapter2.Fill(data_set2)
 
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            ' A single exact match is accepted as typed, without calling rsdd.
+            ' A single exact match is accepted as typed, and its balance is read as a pick does.
             If kk2 = 0 Then
+                rsdd(t)
+                ListBox3.Visible = False
                 Exit Sub
             End If
 

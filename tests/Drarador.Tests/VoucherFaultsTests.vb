@@ -107,6 +107,24 @@ Public Class VoucherFaultsTests
         Assert.Equal(1, Rows("select * from bond1 where acount = '" & a & "' and debt = '185' and declaration like 'B35%'").Count)
     End Sub
 
+    ' Instalments > instalment card (Form89): an account name typed in full takes the account's balance, so
+    ' the card saves as it does when the name is picked from the list.
+    <Fact>
+    Public Sub AnInstalmentCardTakesAFullAccountName()
+        Dim f = Company()
+        Dim a = Account("3504")
+        Transaction(f, a)
+        WithScreens(Sub(boxes)
+                        Dim card = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                        card.ToolStripButton1.PerformClick()
+                        card.TextBox4.Text = a
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(card.TextBox4, {EventArgs.Empty})
+                        card.ToolStripButton2.PerformClick()
+                        Assert.True(Rows("select * from drarador004 where taa02 = '" & a & "'").Count = 1, String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' A Form218 transaction for the client a: fees 100, insurance 50, inspection 25, a line of 40, payment 30.
     Private Sub Transaction(f As Form1, a As String)
         Dim b = Account("3505")
