@@ -356,8 +356,8 @@ Partial Public Class Form8
                         t = Val(TextBox6.Text) * Val(TextBox11.Text)
                     End If
                 End If
-                ' Passing the value through the "n" format rounds t to countn decimal places.
-                t = t.ToString("n" & countn)
+                ' Passing the value through countn (the "n" format with the company's decimal places) rounds t.
+                t = t.ToString(countn)
                 Label31.Text = t
             Else
                 Label31.Text = 0
