@@ -62,9 +62,9 @@ Partial Public Class Form177
                 ToolStripLabel3.Text = data_row3("taa31")
                 ToolStripLabel9.Text = data_row3("taa37")
                 ToolStripLabel5.Visible = False
-                TextBox2.Text = data_row3("taa39")
+                TextBox2.Text = data_row3("taa38")
                 ComboBox19.Text = data_row3("taa40")
-                ComboBox10.Text = data_row3("taa38")
+                ComboBox10.Text = data_row3("taa39")
                 DateTimePicker1.Text = data_row3("taa27")
                 DateTimePicker2.Value = DateTime.Parse(data_row3("taa28"))
                 TextBox7.Text = data_row3("taa23")
@@ -88,7 +88,7 @@ Partial Public Class Form177
                     DataGridView1.Rows(i).Cells("Column1").Value = data_row3("taa03")
                     DataGridView1.Rows(i).Cells("Column2").Value = data_row3("taa04")
                     DataGridView1.Rows(i).Cells("Column15").Value = data_row3("taa05")
-                    DataGridView1.Rows(i).Cells("Column5").Value = data_row3("taa06")
+                    DataGridView1.Rows(i).Cells("Column5").Value = data_row3("taa07")
                     DataGridView1.Rows(i).Cells("Column32").Value = data_row3("taa43")
                     DataGridView1.Rows(i).Cells("Column12").Value = data_row3("taa08")
                     DataGridView1.Rows(i).Cells("Column13").Value = data_row3("taa09")
@@ -137,7 +137,7 @@ Partial Public Class Form177
                     End If
 
 
-                    DataGridView1.Rows(i).Cells("Column7").Value = data_row3("taa07")
+                    DataGridView1.Rows(i).Cells("Column7").Value = data_row3("taa06")
                     DataGridView1.Rows(i).Cells("Column8").Value = data_row3("taa41")
                     ' ToString turns a DBNull into "", so both a null and a blank taa16 show the
                     ' current time.
