@@ -40,6 +40,7 @@ Partial Public Class Form77
             Dim ms3 As New System.IO.MemoryStream
             Dim arrImage() As Byte
             'Bitmap to Byte...
+            If PictureBox1.Image Is Nothing Then Exit Sub
             PictureBox1.Image.Save(ms3, PictureBox1.Image.RawFormat)
             arrImage = ms3.GetBuffer
             ms3.Close()
