@@ -260,9 +260,9 @@ Partial Public Class Form4
                 End If
                 ComboBox5.Text = data_row3.Item("taa05")
                 DomainUpDown1.Text = data_row3.Item("taa06")
-                TextBox7.Text = data_row3.Item("taa07")
-                TextBox8.Text = data_row3.Item("taa08")
-                TextBox9.Text = data_row3.Item("taa09")
+                TextBox8.Text = data_row3.Item("taa07")
+                TextBox9.Text = data_row3.Item("taa08")
+                TextBox3.Text = data_row3.Item("taa09")
                 ComboBox19.Text = data_row3.Item("taa10")
                 ComboBox1.Text = data_row3.Item("taa11")
                 ComboBox2.Text = data_row3.Item("taa12")
