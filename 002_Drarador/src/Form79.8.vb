@@ -6,9 +6,9 @@ Partial Public Class Form79
 
     Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox6.SelectedIndexChanged
         Try
-            ' dgv_r_79 is treated as the last row index, inclusive. Text matching no level leaves
-            ' Column13 as it was.
-            For C As Integer = 0 To dgv_r_79
+            ' Every row of the price list (DataGridView1); dgv_r_79 counts the rows of whichever
+            ' grid was filled last. Text matching no level leaves Column13 as it was.
+            For C As Integer = 0 To DataGridView1.RowCount - 1
                 If ComboBox6.Text = "مستهلك" Then
                     DataGridView1.Rows(C).Cells("Column13").Value = DataGridView1.Rows(C).Cells("Column10").Value
                 ElseIf ComboBox6.Text = "مفرق" Then

@@ -744,6 +744,7 @@
         '
         Me.CheckedListBox1.Location = New System.Drawing.Point(774, 449)
         Me.CheckedListBox1.Name = "CheckedListBox1"
+        Me.CheckedListBox1.Items.AddRange(New Object() {"سعر الجملة", "سعر 1/2 الجملة", "سعر الموزع", "سعر التصدير", "سعر المفرق", "سعر المستهلك"})
         Me.CheckedListBox1.Size = New System.Drawing.Size(200, 95)
         Me.CheckedListBox1.TabIndex = 34
         '
