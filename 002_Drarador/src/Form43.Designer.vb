@@ -277,6 +277,7 @@ Partial Class Form43
         'RadioButton2
         '
         Me.RadioButton2.Location = New System.Drawing.Point(260, 367)
+        Me.RadioButton2.Checked = True
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton2.TabIndex = 17
