@@ -672,6 +672,7 @@ Public Class Form5
                 ComboBox4.Text = data_row3("taa57")
                 ComboBox5.Text = data_row3("taa58")
                 ComboBox8.Text = data_row3("taa59")
+                DateTimePicker5.Value = DateTime.Parse(data_row3("taa33"))
                 TextBox2.Text = data_row3("taa60")
                 TextBox7.Text = data_row3("taa61")
                 TextBox6.Text = data_row3("taa62")

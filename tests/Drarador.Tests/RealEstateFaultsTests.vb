@@ -1,0 +1,75 @@
+Imports System.Data.SqlClient
+
+' Issue 38: the lease contracts (Form5) with the rent (Form144) and sale (Form149) contracts in the same table, the
+' tenants' dues (Form161) and the employees directory (Form123), each driven from Form1 as a user does it.
+<Collection("program")>
+Public Class RealEstateFaultsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' A lease loaded after another and saved keeps its own renewal reminder date (it kept the one shown before).
+    <Fact>
+    Public Sub AnEditedLeaseKeepsItsOwnReminderDate()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfReminder One", #1/1/2026#, #12/31/2026#)
+                          Lease(c, "RfReminder Two", #1/1/2026#, #12/31/2027#)
+                          c.ToolStripButton9.PerformClick()
+                          c.ToolStripButton6.PerformClick()
+                          c.ToolStripButton2.PerformClick()
+                          Assert.Equal("2026/12/01", CStr(Rows("select * from drarador012 where taa03 = 'RfReminder One'").Single()("taa33")))
+                      End Sub)
+    End Sub
+
+    ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
+    Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
+        c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
+        c.ComboBox6.SelectedItem = "قسط واحد"
+        c.DateTimePicker1.Value = start : c.DateTimePicker4.Value = ending
+        c.ComboBox10.SelectedItem = "قبل شهر"
+        c.ToolStripButton2.PerformClick()
+    End Sub
+
+    ' The steps on an empty contracts table, as a new company has it, emptied again after: the demo takes six rows
+    ' in it at most (c_dem1), and other tests add contracts too.
+    Private Shared Sub WithContracts(steps As Action(Of MessageBoxes))
+        Rows("delete from drarador012")
+        Try
+            WithScreens(steps)
+        Finally
+            Rows("delete from drarador012")
+        End Try
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return If(ds.Tables.Count = 0, New List(Of DataRow), ds.Tables(0).Rows.Cast(Of DataRow)().ToList())
+    End Function
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' The form of that type name that the action opens.
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
