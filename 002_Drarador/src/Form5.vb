@@ -68,6 +68,8 @@ Public Class Form5
             ToolStripTextBox1.Text = nnb
             Label4.Text = nnb
             boi = "n"
+            ' A new contract has no number loaded yet, so Delete and Print act on no contract.
+            bba = 0
             ToolStripLabel5.Visible = False
             DateTimePicker1.Value = Now
             DateTimePicker2.Value = Now

@@ -25,6 +25,20 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' Delete on a new, empty lease deletes nothing (it deleted the lease shown before New).
+    <Fact>
+    Public Sub DeleteAfterNewLeavesTheLeaseShownBefore()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfKept", #1/1/2026#, #12/31/2026#)
+                          c.ToolStripButton9.PerformClick()
+                          c.ToolStripButton1.PerformClick()
+                          c.ToolStripButton3.PerformClick()
+                          Assert.Single(Rows("select * from drarador012 where taa03 = 'RfKept'"))
+                      End Sub)
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
