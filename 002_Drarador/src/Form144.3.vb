@@ -311,7 +311,7 @@ Partial Public Class Form144
 
     Private Sub ToolStripButton6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton6.Click
         Try
-            strSQL2 = "select * from drarador012 order by taa01"
+            strSQL2 = "select * from drarador012 where taa88 = '1' order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
@@ -337,7 +337,7 @@ Partial Public Class Form144
             Dim kk As Integer = Val(ToolStripTextBox1.Text.Trim)
             kk = kk - 1
             If kk < 1 Then
-                strSQL2 = "select * from drarador012 order by taa01"
+                strSQL2 = "select * from drarador012 where taa88 = '1' order by taa01"
                 data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                 data_set2 = New DataSet
                 data_adapter2.Fill(data_set2)
@@ -362,7 +362,7 @@ Partial Public Class Form144
             ' stored taa01.
             kk1 = kk1 + 1
             Dim last_no As Integer
-            strSQL2 = "select * from drarador012 order by taa01"
+            strSQL2 = "select * from drarador012 where taa88 = '1' order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
@@ -385,7 +385,7 @@ Partial Public Class Form144
 
     Private Sub ToolStripButton9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton9.Click
         Try
-            strSQL2 = "select * from drarador012 order by taa01"
+            strSQL2 = "select * from drarador012 where taa88 = '1' order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)

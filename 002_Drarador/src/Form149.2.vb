@@ -221,7 +221,7 @@ Partial Public Class Form149
 
     Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs) Handles ToolStripButton6.Click
         Try
-            strSQL2 = "select * from drarador012 order by taa01"
+            strSQL2 = "select * from drarador012 where taa88 = '2' order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
@@ -248,7 +248,7 @@ Partial Public Class Form149
             ' lower number if 4 has no header.
             lfn = lfn - 1
             If lfn < 1 Then
-                strSQL2 = "select * from drarador012 order by taa01"
+                strSQL2 = "select * from drarador012 where taa88 = '2' order by taa01"
                 data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                 data_set2 = New DataSet
                 data_adapter2.Fill(data_set2)
@@ -270,7 +270,7 @@ Partial Public Class Form149
         Try
             lfn = Val(Me.ToolStripTextBox1.Text.Trim())
             lfn = lfn + 1
-            strSQL2 = "select * from drarador012 order by taa01"
+            strSQL2 = "select * from drarador012 where taa88 = '2' order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
@@ -296,13 +296,12 @@ Partial Public Class Form149
 
     Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs) Handles ToolStripButton9.Click
         Try
-            strSQL2 = "select * from drarador012 order by taa01"
+            strSQL2 = "select * from drarador012 where taa88 = '2' order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            ' The last row in taa01 order holds the highest contract number, whichever kind of row
-            ' it is.
+            ' The last sale row (taa88 2) in taa01 order holds the highest sale contract number.
             If kk2 >= 0 Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
                 lod_card(Val(data_row2("taa01")))

@@ -588,7 +588,7 @@ Public Class Form5
 
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         Try
-            strSQL4 = "select * from drarador012 order by taa01"
+            strSQL4 = "select * from drarador012 where taa88 = '0' order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
@@ -610,7 +610,7 @@ Public Class Form5
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         Try
-            strSQL4 = "select * from drarador012 order by taa01"
+            strSQL4 = "select * from drarador012 where taa88 = '0' order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
@@ -633,7 +633,7 @@ Public Class Form5
             N_R = "o"
             ' N_R becomes "o" even when no row matches. In that case bba is set to 0, and saving
             ' then does nothing until "new" is pressed.
-            strSQL3 = "select * from drarador012 where taa01 = '" & t1 & "' "
+            strSQL3 = "select * from drarador012 where taa01 = '" & t1 & "' and taa88 = '0' "
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)

@@ -39,6 +39,26 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' The lease screen's Last and the rent contract screen's First step over their own contracts only (Form5 read a
+    ' rent contract's row: A2886; Form144 found nothing at a lease's number).
+    <Fact>
+    Public Sub EachContractScreenBrowsesItsOwnContracts()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfBrowse Lease", #1/1/2026#, #12/31/2026#)
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          Contract(k, "RfBrowse Rent")
+                          boxes.Texts.Clear()
+                          c.ToolStripButton9.PerformClick()
+                          k.ToolStripButton1.PerformClick()
+                          k.ToolStripButton6.PerformClick()
+                          Assert.Equal("RfBrowse Lease", c.ComboBox2.Text)
+                          Assert.Equal("RfBrowse Rent", k.ComboBox2.Text)
+                          Assert.Empty(boxes.Texts)
+                      End Sub)
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
@@ -46,6 +66,14 @@ Public Class RealEstateFaultsTests
         c.DateTimePicker1.Value = start : c.DateTimePicker4.Value = ending
         c.ComboBox10.SelectedItem = "قبل شهر"
         c.ToolStripButton2.PerformClick()
+    End Sub
+
+    ' A rent contract typed into Form144 and saved.
+    Private Shared Sub Contract(k As Form144, tenant As String)
+        k.ToolStripButton1.PerformClick()
+        k.ComboBox1.Text = tenant & " file" : k.ComboBox2.Text = tenant : k.TextBox19.Text = "6000"
+        k.ComboBox6.SelectedItem = "شهر" : k.TextBox18.Text = "12"
+        k.ToolStripButton2.PerformClick()
     End Sub
 
     ' The steps on an empty contracts table, as a new company has it, emptied again after: the demo takes six rows
