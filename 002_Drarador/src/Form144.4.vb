@@ -144,22 +144,10 @@ Partial Public Class Form144
             ' Nothing is read or deleted unless the user confirms with OK.
             If MessageBox.Show("هل تريد حذف العقد بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1 _
                                          , MessageBoxOptions.RightAlign) = Windows.Forms.DialogResult.OK Then
-                ' The number is rebuilt as six zero-padded digits for the taa01 lookup, for
-                ' example 42 becomes "000042". Numbers of 100000 or more are used unpadded.
+                ' The number is looked up as the save and the edit store it, unpadded (4, not "000004"),
+                ' as browse, Form108 and Form161 read it.
                 nnb = Val(bba)
-                If nnb <= 9 Then
-                    snnb = "00000" & nnb
-                ElseIf nnb <= 99 Then
-                    snnb = "0000" & nnb
-                ElseIf nnb <= 999 Then
-                    snnb = "000" & nnb
-                ElseIf nnb <= 9999 Then
-                    snnb = "00" & nnb
-                ElseIf nnb <= 99999 Then
-                    snnb = "0" & nnb
-                Else
-                    snnb = nnb
-                End If
+                snnb = nnb
                 strSQL3 = "select * from drarador012 where taa01 = @snnb "
                 data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
                 data_adapter3.SelectCommand.Parameters.AddWithValue("@snnb", snnb)

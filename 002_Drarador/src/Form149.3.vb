@@ -113,22 +113,10 @@ Partial Public Class Form149
 
             If MessageBox.Show("هل تريد حذف العقد بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
-            ' The key is rebuilt as six characters with zeros on the left. For example, 42 becomes
-            ' "000042" and 12345 becomes "012345". Numbers above 99999 are used as they are.
+            ' The number is looked up as the save and the edit store it, unpadded (4, not "000004"),
+            ' as browse, Form108 and Form161 read it.
             nnb = Val(bba)
-            If nnb <= 9 Then
-                snnb = "00000" & nnb
-            ElseIf nnb <= 99 Then
-                snnb = "0000" & nnb
-            ElseIf nnb <= 999 Then
-                snnb = "000" & nnb
-            ElseIf nnb <= 9999 Then
-                snnb = "00" & nnb
-            ElseIf nnb <= 99999 Then
-                snnb = "0" & nnb
-            Else
-                snnb = nnb
-            End If
+            snnb = nnb
 
             ' The record is deleted only if at least one row with this key exists. Cancelling the
             ' prompt above exits with nothing changed.

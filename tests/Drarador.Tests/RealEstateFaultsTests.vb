@@ -59,6 +59,25 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A rent contract (Form144) and a sale contract (Form149) are deleted with their rows (the delete looked for
+    ' "000001" while the save stores "1").
+    <Fact>
+    Public Sub RentAndSaleContractsAreDeleted()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          Contract(k, "RfDeleted Rent")
+                          k.ToolStripButton9.PerformClick()
+                          k.ToolStripButton3.PerformClick()
+                          Dim s = CType(Opened("Form149", Sub() ProgramFixture.ClickMenu(f, "ButtonItem33")), Form149)
+                          s.ComboBox1.Text = "RfDeleted Seller" : s.ComboBox2.Text = "RfDeleted Buyer" : s.TextBox19.Text = "500000"
+                          s.ToolStripButton2.PerformClick()
+                          s.ToolStripButton9.PerformClick()
+                          s.ToolStripButton3.PerformClick()
+                          Assert.Empty(Rows("select * from drarador012"))
+                      End Sub)
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
