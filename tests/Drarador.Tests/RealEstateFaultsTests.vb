@@ -78,6 +78,22 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A lease of 12000 in one payment, begun today, shows 12000 due in the tenants' dues (Form161 left it out).
+    <Fact>
+    Public Sub ALeaseShowsInTheTenantsDues()
+        Dim f = program.MainForm()
+        Dim due As Object = Nothing
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfDues Tenant", Today, Today.AddYears(1))
+                          Dim d = CType(Opened("Form161", Sub() ProgramFixture.ClickMenu(f, "ButtonItem51")), Form161)
+                          d.DateTimePicker1.Value = Today.AddDays(-1) : d.DateTimePicker2.Value = Today.AddDays(1)
+                          d.ToolStripButton1.PerformClick()
+                          due = d.DataGridView2.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CStr(x.Cells("Column4").Value) = "RfDues Tenant").Cells("Column5").Value
+                      End Sub)
+        Assert.Equal(12000D, CDec(due))
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
