@@ -122,10 +122,8 @@ Partial Public Class Form123
                 rr2 = 3
             End If
 
-            ' Focus() is a call, not a test. It tries to move input focus to the tab page and
-            ' returns whether that worked, and the result picks between the group save and the
-            ' employee save.
-            If TabPage2.Focus = True Then
+            ' The tab shown picks between the group save and the employee save.
+            If TabControl1.SelectedTab Is TabPage2 Then
                 Try
                     sav_g()
                 Catch ex As Exception

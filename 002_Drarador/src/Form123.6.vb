@@ -178,8 +178,7 @@ Partial Public Class Form123
         Try
 
 
-            ' Composed before the id is regenerated below, so namedd keeps the id as typed and not
-            ' the one new_id returns.
+            ' The employee is saved under the code as typed (TextBox19), which namedd also holds.
             namedd = TextBox18.Text.Trim & " -" & TextBox19.Text.Trim
 
             ' Empty so nothing is reselected after a new record is saved.
@@ -204,11 +203,6 @@ Partial Public Class Form123
                 Exit Sub
 
             End If
-            ' Each call receives the previous result as its input, so removing one of the three
-            ' calls changes the id that is saved.
-            TextBox19.Text = new_id(new_neme, TextBox19.Text.Trim, "M")
-            TextBox19.Text = new_id(new_neme, TextBox19.Text.Trim, "M")
-            TextBox19.Text = new_id(new_neme, TextBox19.Text.Trim, "M")
             ProgressBar1.Value = 10
             sfraction(ComboBox6.Text.Trim, TextBox19.Text.Trim)
             ProgressBar1.Value = 30
@@ -350,6 +344,7 @@ Partial Public Class Form123
         TextBox9.Text = ""
         Label31.Text = ""
         ComboBox6.Text = ""
+        lod_c6()
 
         ComboBox4.Text = ""
         TextBox20.Text = ""

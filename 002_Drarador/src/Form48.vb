@@ -399,13 +399,13 @@ Partial Public Class Form48
     End Sub
 
     ''' <summary>
-    ''' Checks and saves the entry on the tab that takes focus. For groups, new_card_g chooses
+    ''' Checks and saves the entry on the tab shown. For groups, new_card_g chooses
     ''' between insert and update.
     ''' </summary>
     Private Sub Process2_Exited(ByVal sender As Object, ByVal e As EventArgs) Handles Process2.Exited
 
         Try
-            If TabPage2.Focus Then
+            If TabControl1.SelectedTab Is TabPage2 Then
 
                 ' A group needs both a code and a name. Each missing field stops the save and puts
                 ' the cursor back in that box.
@@ -480,7 +480,7 @@ Partial Public Class Form48
 
                 End If
 
-            ElseIf TabPage7.Focus Then
+            ElseIf TabControl1.SelectedTab Is TabPage7 Then
 
                 If TextBox19.Text.Trim = "" Then
                     If close_lan = "1" Or close_lan = "3" Then

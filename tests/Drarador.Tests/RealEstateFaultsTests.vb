@@ -94,6 +94,31 @@ Public Class RealEstateFaultsTests
         Assert.Equal(12000D, CDec(due))
     End Sub
 
+    ' Employees directory (Form123): a department saved on its tab is in the employee's department list, and two
+    ' employees saved one after the other on the personal data tab keep the codes typed (the list was empty, 101
+    ' became 104, and the second save took the department path: A1368).
+    <Fact>
+    Public Sub TwoEmployeesAreSavedInADepartmentOfTheList()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form123", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0203")), Form123)
+                        d.TabControl1.SelectedTab = d.TabPage2
+                        Application.DoEvents()
+                        d.TextBox1.Text = "9381" : d.TextBox2.Text = "RfDept"
+                        d.ToolStripButton2.PerformClick()
+                        For Each employee In {"938101:RfEmployee One", "938102:RfEmployee Two"}
+                            d.ToolStripButton1.PerformClick()
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.TextBox19.Text = employee.Split(":"c)(0) : d.TextBox18.Text = employee.Split(":"c)(1)
+                            d.ComboBox6.SelectedItem = "RfDept -9381"
+                            d.ToolStripButton2.PerformClick()
+                        Next
+                    End Sub)
+        Dim saved = Rows("select * from employee where ename like 'RfEmployee%' order by enumber")
+        Assert.Equal({"938101", "938102"}, saved.Select(Function(r) CStr(r("enumber"))).ToArray())
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
