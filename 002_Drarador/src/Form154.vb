@@ -520,6 +520,9 @@ Public Class Form154
             If kk4 = 0 Then
                 data_row4 = data_set4.Tables(0).Rows(kk4)
                 ComboBox1.Text = Val(data_row4.Item("taa01"))
+                ' The property number is copied as shown in ComboBox1, without the zero padding,
+                ' whether or not the property has a contract.
+                Label28.Text = ComboBox1.Text
                 ComboBox2.Text = data_row4.Item("taa05")
                 ComboBox5.Text = data_row4.Item("taa02")
                 Label20.Text = data_row4.Item("taa02")
@@ -555,8 +558,6 @@ Public Class Form154
             ' supplies the tenant and the contract number.
             If kk3 >= 0 Then
                 data_row3 = data_set3.Tables(0).Rows(kk3)
-                ' The property number is copied as shown in ComboBox1, without the zero padding.
-                Label28.Text = ComboBox1.Text
                 Label12.Text = data_row3.Item("taa03")
                 Label13.Text = Val(data_row3.Item("taa01"))
 
@@ -920,6 +921,7 @@ Public Class Form154
             If kk4 = 0 Then
                 data_row4 = data_set4.Tables(0).Rows(kk4)
                 ComboBox1.Text = Val(data_row4.Item("taa01"))
+                Label28.Text = ComboBox1.Text
 
                 ComboBox2.Text = data_row4.Item("taa05")
                 ComboBox5.Text = data_row4.Item("taa02")
@@ -951,8 +953,6 @@ Public Class Form154
                 kk3 = data_set3.Tables(0).Rows.Count - 1
                 If kk3 >= 0 Then
                     data_row3 = data_set3.Tables(0).Rows(kk3)
-
-                    Label28.Text = ComboBox1.Text
 
                     Label12.Text = data_row3.Item("taa03")
                     Label13.Text = Val(data_row3.Item("taa01"))
@@ -1248,6 +1248,7 @@ Public Class Form154
             If kk4 = 0 Then
                 data_row4 = data_set4.Tables(0).Rows(kk4)
                 ComboBox1.Text = Val(data_row4.Item("taa01"))
+                Label28.Text = ComboBox1.Text
 
                 ComboBox2.Text = data_row4.Item("taa05")
                 ComboBox5.Text = data_row4.Item("taa02")
@@ -1279,7 +1280,6 @@ Public Class Form154
                 kk3 = data_set3.Tables(0).Rows.Count - 1
                 If kk3 >= 0 Then
                     data_row3 = data_set3.Tables(0).Rows(kk3)
-                    Label28.Text = ComboBox1.Text
 
                     Label12.Text = data_row3.Item("taa03")
                     Label13.Text = Val(data_row3.Item("taa01"))
