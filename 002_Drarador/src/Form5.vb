@@ -68,6 +68,8 @@ Public Class Form5
             ToolStripTextBox1.Text = nnb
             Label4.Text = nnb
             boi = "n"
+            ' A new contract has no number loaded yet, so Delete and Print act on no contract.
+            bba = 0
             ToolStripLabel5.Visible = False
             DateTimePicker1.Value = Now
             DateTimePicker2.Value = Now
@@ -453,8 +455,9 @@ Public Class Form5
             End If
             ' The arguments are positional: argument N fills column taaN. For example, the 17th
             ' argument (TextBox5) is taa17, the 27th (ToolStripLabel4) is taa27 and the 36th
-            ' (chh2) is taa36. Inserting or removing one shifts every later column.
-            insert_record_drarador012("drarador012", nnb, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, "", "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            ' (chh2) is taa36. Inserting or removing one shifts every later column. The rent (TextBox5)
+            ' goes also into taa43 as the contract's first payment, from which Form161 reads the dues.
+            insert_record_drarador012("drarador012", nnb, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             If nnb >= 1 Then
                 pr_photo1()
             End If
@@ -586,7 +589,7 @@ Public Class Form5
 
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         Try
-            strSQL4 = "select * from drarador012 order by taa01"
+            strSQL4 = "select * from drarador012 where taa88 = '0' order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
@@ -608,7 +611,7 @@ Public Class Form5
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         Try
-            strSQL4 = "select * from drarador012 order by taa01"
+            strSQL4 = "select * from drarador012 where taa88 = '0' order by taa01"
             data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
@@ -631,7 +634,7 @@ Public Class Form5
             N_R = "o"
             ' N_R becomes "o" even when no row matches. In that case bba is set to 0, and saving
             ' then does nothing until "new" is pressed.
-            strSQL3 = "select * from drarador012 where taa01 = '" & t1 & "' "
+            strSQL3 = "select * from drarador012 where taa01 = '" & t1 & "' and taa88 = '0' "
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
@@ -672,6 +675,7 @@ Public Class Form5
                 ComboBox4.Text = data_row3("taa57")
                 ComboBox5.Text = data_row3("taa58")
                 ComboBox8.Text = data_row3("taa59")
+                DateTimePicker5.Value = DateTime.Parse(data_row3("taa33"))
                 TextBox2.Text = data_row3("taa60")
                 TextBox7.Text = data_row3("taa61")
                 TextBox6.Text = data_row3("taa62")
@@ -750,7 +754,7 @@ Public Class Form5
                 ' transaction around the two steps. insert_record_drarador012 shows its own error and
                 ' returns, so this method still goes on to the photo step and the success message.
                 delet_record4("drarador012", "taa01", tt1)
-                insert_record_drarador012("drarador012", tt1, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, "", "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                insert_record_drarador012("drarador012", tt1, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 pr_photo1()
                 MsgBox("تمت عملية التعديل بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.OkOnly, "تنبيه")
             End If

@@ -1,0 +1,177 @@
+Imports System.Data.SqlClient
+
+' Issue 38: the lease contracts (Form5) with the rent (Form144) and sale (Form149) contracts in the same table, the
+' tenants' dues (Form161) and the employees directory (Form123), each driven from Form1 as a user does it.
+<Collection("program")>
+Public Class RealEstateFaultsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' A lease loaded after another and saved keeps its own renewal reminder date (it kept the one shown before).
+    <Fact>
+    Public Sub AnEditedLeaseKeepsItsOwnReminderDate()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfReminder One", #1/1/2026#, #12/31/2026#)
+                          Lease(c, "RfReminder Two", #1/1/2026#, #12/31/2027#)
+                          c.ToolStripButton9.PerformClick()
+                          c.ToolStripButton6.PerformClick()
+                          c.ToolStripButton2.PerformClick()
+                          Assert.Equal("2026/12/01", CStr(Rows("select * from drarador012 where taa03 = 'RfReminder One'").Single()("taa33")))
+                      End Sub)
+    End Sub
+
+    ' Delete on a new, empty lease deletes nothing (it deleted the lease shown before New).
+    <Fact>
+    Public Sub DeleteAfterNewLeavesTheLeaseShownBefore()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfKept", #1/1/2026#, #12/31/2026#)
+                          c.ToolStripButton9.PerformClick()
+                          c.ToolStripButton1.PerformClick()
+                          c.ToolStripButton3.PerformClick()
+                          Assert.Single(Rows("select * from drarador012 where taa03 = 'RfKept'"))
+                      End Sub)
+    End Sub
+
+    ' The lease screen's Last and the rent contract screen's First step over their own contracts only (Form5 read a
+    ' rent contract's row: A2886; Form144 found nothing at a lease's number).
+    <Fact>
+    Public Sub EachContractScreenBrowsesItsOwnContracts()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfBrowse Lease", #1/1/2026#, #12/31/2026#)
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          Contract(k, "RfBrowse Rent")
+                          boxes.Texts.Clear()
+                          c.ToolStripButton9.PerformClick()
+                          k.ToolStripButton1.PerformClick()
+                          k.ToolStripButton6.PerformClick()
+                          Assert.Equal("RfBrowse Lease", c.ComboBox2.Text)
+                          Assert.Equal("RfBrowse Rent", k.ComboBox2.Text)
+                          Assert.Empty(boxes.Texts)
+                      End Sub)
+    End Sub
+
+    ' A rent contract (Form144) and a sale contract (Form149) are deleted with their rows (the delete looked for
+    ' "000001" while the save stores "1").
+    <Fact>
+    Public Sub RentAndSaleContractsAreDeleted()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          Contract(k, "RfDeleted Rent")
+                          k.ToolStripButton9.PerformClick()
+                          k.ToolStripButton3.PerformClick()
+                          Dim s = CType(Opened("Form149", Sub() ProgramFixture.ClickMenu(f, "ButtonItem33")), Form149)
+                          s.ComboBox1.Text = "RfDeleted Seller" : s.ComboBox2.Text = "RfDeleted Buyer" : s.TextBox19.Text = "500000"
+                          s.ToolStripButton2.PerformClick()
+                          s.ToolStripButton9.PerformClick()
+                          s.ToolStripButton3.PerformClick()
+                          Assert.Empty(Rows("select * from drarador012"))
+                      End Sub)
+    End Sub
+
+    ' A lease of 12000 in one payment, begun today, shows 12000 due in the tenants' dues (Form161 left it out).
+    <Fact>
+    Public Sub ALeaseShowsInTheTenantsDues()
+        Dim f = program.MainForm()
+        Dim due As Object = Nothing
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfDues Tenant", Today, Today.AddYears(1))
+                          Dim d = CType(Opened("Form161", Sub() ProgramFixture.ClickMenu(f, "ButtonItem51")), Form161)
+                          d.DateTimePicker1.Value = Today.AddDays(-1) : d.DateTimePicker2.Value = Today.AddDays(1)
+                          d.ToolStripButton1.PerformClick()
+                          due = d.DataGridView2.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CStr(x.Cells("Column4").Value) = "RfDues Tenant").Cells("Column5").Value
+                      End Sub)
+        Assert.Equal(12000D, CDec(due))
+    End Sub
+
+    ' Employees directory (Form123): a department saved on its tab is in the employee's department list, and two
+    ' employees saved one after the other on the personal data tab keep the codes typed (the list was empty, 101
+    ' became 104, and the second save took the department path: A1368).
+    <Fact>
+    Public Sub TwoEmployeesAreSavedInADepartmentOfTheList()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form123", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0203")), Form123)
+                        d.TabControl1.SelectedTab = d.TabPage2
+                        Application.DoEvents()
+                        d.TextBox1.Text = "9381" : d.TextBox2.Text = "RfDept"
+                        d.ToolStripButton2.PerformClick()
+                        For Each employee In {"938101:RfEmployee One", "938102:RfEmployee Two"}
+                            d.ToolStripButton1.PerformClick()
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.TextBox19.Text = employee.Split(":"c)(0) : d.TextBox18.Text = employee.Split(":"c)(1)
+                            d.ComboBox6.SelectedItem = "RfDept -9381"
+                            d.ToolStripButton2.PerformClick()
+                        Next
+                    End Sub)
+        Dim saved = Rows("select * from employee where ename like 'RfEmployee%' order by enumber")
+        Assert.Equal({"938101", "938102"}, saved.Select(Function(r) CStr(r("enumber"))).ToArray())
+    End Sub
+
+    ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
+    Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
+        c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
+        c.ComboBox6.SelectedItem = "قسط واحد"
+        c.DateTimePicker1.Value = start : c.DateTimePicker4.Value = ending
+        c.ComboBox10.SelectedItem = "قبل شهر"
+        c.ToolStripButton2.PerformClick()
+    End Sub
+
+    ' A rent contract typed into Form144 and saved.
+    Private Shared Sub Contract(k As Form144, tenant As String)
+        k.ToolStripButton1.PerformClick()
+        k.ComboBox1.Text = tenant & " file" : k.ComboBox2.Text = tenant : k.TextBox19.Text = "6000"
+        k.ComboBox6.SelectedItem = "شهر" : k.TextBox18.Text = "12"
+        k.ToolStripButton2.PerformClick()
+    End Sub
+
+    ' The steps on an empty contracts table, as a new company has it, emptied again after: the demo takes six rows
+    ' in it at most (c_dem1), and other tests add contracts too.
+    Private Shared Sub WithContracts(steps As Action(Of MessageBoxes))
+        Rows("delete from drarador012")
+        Try
+            WithScreens(steps)
+        Finally
+            Rows("delete from drarador012")
+        End Try
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return If(ds.Tables.Count = 0, New List(Of DataRow), ds.Tables(0).Rows.Cast(Of DataRow)().ToList())
+    End Function
+
+    ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
+    Private Shared Sub WithScreens(steps As Action(Of MessageBoxes))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                steps(boxes)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' The form of that type name that the action opens.
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+End Class
