@@ -135,15 +135,15 @@ Partial Public Class Form79
                                 Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
 
                                 If dater <= date31march Then
-                                    ' The rate columns are assigned straight to Decimal, so a
-                                    ' DBNull rate throws here and the Catch stops the fill.
-                                    temp80 = data_row4.Item("trem61")
+                                    ' The quarter's rate, read with Val as the invoices read it: an item
+                                    ' whose rate was never declared (empty) counts as 0.
+                                    temp80 = Val(data_row4.Item("trem61") & "")
                                 ElseIf dater <= date30june Then
-                                    temp80 = data_row4.Item("trem68")
+                                    temp80 = Val(data_row4.Item("trem68") & "")
                                 ElseIf dater <= date30september Then
-                                    temp80 = data_row4.Item("trem69")
+                                    temp80 = Val(data_row4.Item("trem69") & "")
                                 ElseIf dater <= date31december Then
-                                    temp80 = data_row4.Item("trem70")
+                                    temp80 = Val(data_row4.Item("trem70") & "")
                                 End If
 
                                 ' Tax is the quarter's rate applied to the net price. A rate of 15
@@ -199,13 +199,13 @@ Partial Public Class Form79
                                 Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
 
                                 If dater <= date31march Then
-                                    temp80 = data_row4.Item("trem61")
+                                    temp80 = Val(data_row4.Item("trem61") & "")
                                 ElseIf dater <= date30june Then
-                                    temp80 = data_row4.Item("trem68")
+                                    temp80 = Val(data_row4.Item("trem68") & "")
                                 ElseIf dater <= date30september Then
-                                    temp80 = data_row4.Item("trem69")
+                                    temp80 = Val(data_row4.Item("trem69") & "")
                                 ElseIf dater <= date31december Then
-                                    temp80 = data_row4.Item("trem70")
+                                    temp80 = Val(data_row4.Item("trem70") & "")
                                 End If
 
                                 temp78 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) * temp80 / 100
@@ -260,13 +260,13 @@ Partial Public Class Form79
                             Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
 
                             If dater <= date31march Then
-                                temp80 = data_row4.Item("trem61")
+                                temp80 = Val(data_row4.Item("trem61") & "")
                             ElseIf dater <= date30june Then
-                                temp80 = data_row4.Item("trem68")
+                                temp80 = Val(data_row4.Item("trem68") & "")
                             ElseIf dater <= date30september Then
-                                temp80 = data_row4.Item("trem69")
+                                temp80 = Val(data_row4.Item("trem69") & "")
                             ElseIf dater <= date31december Then
-                                temp80 = data_row4.Item("trem70")
+                                temp80 = Val(data_row4.Item("trem70") & "")
                             End If
 
                             temp78 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) * temp80 / 100
