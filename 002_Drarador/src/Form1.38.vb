@@ -943,6 +943,9 @@ Partial Public Class Form1
             ' no order numbers) and RadioButton115 "بدون" (bas548).
             update_record15("basics", "bas16", "0")
             update_record15("basics1", "bas548", "1")
+            ' The payment kind a new sales invoice and order start on (selw, Form72's ComboBox15): cash, as the steps
+            ' give the point of sale's (bas188).
+            update_record15("basics", "selw", "نقدي")
             ' And those the quote, the order (Form167, Form143) and the purchase invoice and return (Form115, Form241) read, as Form72's save writes them from
             ' its untouched boxes: unchecked boxes "0" (CheckBox101's bas1, CheckBox9's bas10 and CheckBox8's bas138, which the transfer (Form66) reads, too), empty width boxes their
             ' "10"/"0"/"" fallback, the headings of TextBox135/134/131 and the fallbacks of TextBox46/47,

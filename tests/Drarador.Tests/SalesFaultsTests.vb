@@ -1,0 +1,250 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+' Sales invoices and the point of sale (issue 34) through the program's own screens: the payment kind of a new
+' invoice and order, the journal rows of a deleted invoice, the VAT of an edited VAT invoice (Form103), the customer
+' typed in full in Form103 and the point of sale's default branch under the English interface. The company gets its
+' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
+' options the screens read are set as the options screen (Form72) sets them.
+<Collection("program")>
+Public Class SalesFaultsTests
+    Implements IDisposable
+    Private ReadOnly program As ProgramFixture
+    Private ReadOnly before As List(Of Form)
+    Private ReadOnly boxes As MessageBoxes
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+        Dim f = program.MainForm()
+        boxes = New MessageBoxes With {.Reply = DialogResult.OK}
+        before = Application.OpenForms.Cast(Of Form)().ToList()
+        If Rows("select * from stores1").Count = 0 Then
+            Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
+            Tool(card, "ToolStripButton6").PerformClick()
+            Ctl(Of TextBox)(card, "TextBox5").Text = "المستودع الرئيسي"
+            Tool(card, "ToolStripButton7").PerformClick()
+            card.Close()
+        End If
+        For Each a In {"3401|مبيعات ب34|متاجرة|6", "3402|زبون ب34|ميزانية|7", "3404|صندوق ب34|ميزانية|8", "3405|ضريبة ب34|ميزانية|8"}
+            Dim p = a.Split("|"c)
+            If Rows("select * from treetable where anumber = @p0", p(0)).Count = 0 Then
+                Dim tree = Open("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201"))
+                Ctl(Of TextBox)(tree, "TextBox1").Text = p(0)
+                Ctl(Of TextBox)(tree, "TextBox2").Text = p(1)
+                Ctl(Of ComboBox)(tree, "ComboBox1").Text = p(2)
+                Ctl(Of RadioButton)(tree, "RadioButton" & p(3)).Checked = True
+                Tool(tree, "ToolStripButton2").PerformClick()
+                tree.Close()
+            End If
+        Next
+        If Rows("select * from currency").Count = 0 Then
+            Dim money = Open("Form52", Sub() ProgramFixture.ClickMenu(f, "ButtonItem95"))
+            Tool(money, "ToolStripButton1").PerformClick()
+            Ctl(Of TextBox)(money, "TextBox1").Text = "دينار" : Ctl(Of TextBox)(money, "TextBox3").Text = "Dinar"
+            Ctl(Of TextBox)(money, "TextBox2").Text = "1"
+            Tool(money, "ToolStripButton2").PerformClick()
+            money.Close()
+        End If
+        If Rows("select * from treetable1 where mnumber = 'B34S'").Count = 0 Then
+            Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
+            Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+            Application.DoEvents()
+            Tool(card, "ToolStripButton6").PerformClick()
+            Ctl(Of TextBox)(card, "TextBox19").Text = "B34S" : Ctl(Of TextBox)(card, "TextBox18").Text = "قلم ب34"
+            Ctl(Of TextBox)(card, "TextBox6").Text = "10"
+            For Each vat In {"TextBox38", "TextBox43", "TextBox54", "TextBox55"}
+                Ctl(Of TextBox)(card, vat).Text = "15"
+            Next
+            Ctl(Of CheckBox)(card, "CheckBox7").Checked = True
+            Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+            Tool(card, "ToolStripButton7").PerformClick()
+            card.Close()
+        End If
+        ' The base currency, the invoice options' sales, cash-box and VAT accounts, the point of sale's and the sale of a quantity run out
+        ' (bas417), as Form10 and Form72 save them; the user's saved settings are taken again afterwards.
+        If bas42 = "" Then bas42 = CStr(Rows("select * from currency").First()("cname"))
+        m_sel = Acc("3401") : m_sdis_s = Acc("3401") : m_tran_s = Acc("3401") : d_payment = Acc("3404") : selbox = Acc("3404")
+        bas38 = Acc("3405") : bas417 = "1" : bas183 = Acc("3401") : bas162 = Acc("3404") : bas163 = Acc("3401")
+        boxes.Texts.Clear()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ProgramFixture.CloseOpened(before)
+        Using options As New Form72
+            options.Lod_vale1(user_name)
+        End Using
+        boxes.Dispose()
+    End Sub
+
+    ' A new sales invoice (Form263) and a new order (Form143) start on the cash kind, a new company's default (selw),
+    ' and the invoice saved so posts a balanced journal.
+    <Fact>
+    Public Sub ANewInvoiceAndOrderStartOnThePaymentKind()
+        Dim order = Open("Form143", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0409"))
+        Assert.Contains(Ctl(Of ComboBox)(order, "ComboBox1").Text, {"نقدي", "Cash"})
+        Dim inv = Invoice("0")
+        Assert.Contains(Ctl(Of ComboBox)(inv, "ComboBox1").Text, {"نقدي", "Cash"})
+        Line(inv, "B34S", "2")
+        Dim rowsOf = Journal(Save(inv))
+        Assert.True(rowsOf.Count > 0, String.Join(" // ", boxes.Texts))
+        Assert.Equal(rowsOf.Sum(Function(r) Val(r("debt"))), rowsOf.Sum(Function(r) Val(r("credit"))))
+    End Sub
+
+    ' A sales invoice (Form263) brought back and deleted leaves no journal (daily) rows.
+    <Fact>
+    Public Sub ADeletedInvoiceLeavesNoJournalRows()
+        Dim inv = Invoice("0")
+        Line(inv, "B34S", "1")
+        Dim number = Save(inv)
+        Assert.NotEmpty(Journal(number))
+        BringBack(inv, number)
+        Tool(inv, "ToolStripButton3").PerformClick()
+        Application.DoEvents()
+        Assert.True(Journal(number).Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' A VAT invoice (Form103) brought back and edited keeps its VAT in the VAT account and a balanced journal.
+    <Fact>
+    Public Sub AnEditedVatInvoiceKeepsItsVat()
+        Dim inv = Invoice("1")
+        Ctl(Of ComboBox)(inv, "ComboBox21").SelectedIndex = 3
+        Line(inv, "B34S", "2")
+        Dim number = Save(inv)
+        BringBack(inv, number)
+        Line(inv, "B34S", "4", 0)
+        Save(inv)
+        Dim vat = Rows("select * from " & Modify_table(Modify_table(Modify_table(Acc("3405"))))).Where(Function(r) Val(r("bnumber")) = number).ToList()
+        Assert.Equal(Math.Round(40 - 40 / 1.15, 2), Math.Round(vat.Sum(Function(r) Val(r("credit"))), 2))
+        Dim rowsOf = Journal(number)
+        Assert.Equal(Math.Round(rowsOf.Sum(Function(r) Val(r("debt"))), 2), Math.Round(rowsOf.Sum(Function(r) Val(r("credit"))), 2))
+    End Sub
+
+    ' A customer typed in full in the VAT invoice (Form103) and left is kept, with no message.
+    <Fact>
+    Public Sub ACustomerTypedInFullIsKeptInTheVatInvoice()
+        Dim inv = Invoice("1")
+        Dim customer = Ctl(Of TextBox)(inv, "TextBox20")
+        customer.Text = Acc("3402")
+        Raise(customer, "OnLeave")
+        Assert.Equal(Acc("3402"), Ctl(Of TextBox)(inv, "TextBox2").Text)
+        Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' The point of sale (Form67) with its default branch stored by its English name, as the invoice options offer it
+    ' under the English interface: the branch boxes are filled and saving a bill does not close the screen.
+    <Fact>
+    Public Sub ThePointOfSaleFindsTheDefaultBranchByItsEnglishName()
+        Dim branch = Rows("select * from drarador026").First()
+        Dim was = {reselbox, bas652}
+        reselbox = CStr(branch("taa02")) : bas652 = "67"
+        Try
+            Dim pos = Open("Form67", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401"))
+            Assert.Equal(CStr(branch("taa01")), Tool(pos, "ToolStripComboBox1").Text)
+            Assert.Equal(CStr(branch("taa02")), Tool(pos, "ToolStripComboBox2").Text)
+            Raise(Ctl(Of Label)(pos, "Label34"), "OnClick")
+            Assert.DoesNotContain("لا يوجد لديك فرع افتراضي الرجاء ضبط خيارات الفواتير", boxes.Texts)
+            Assert.False(pos.IsDisposed)
+        Finally
+            reselbox = was(0) : bas652 = was(1)
+        End Try
+    End Sub
+
+    ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it).
+    Private Function Invoice(vat As String) As Form
+        bas750 = "0" : bas653 = vat : bas785 = "0"
+        Dim inv = Open(If(vat = "1", "Form103", "Form263"), Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
+        Return inv
+    End Function
+
+    ' Types the item's code and the quantity into the invoice grid's row, as a user does.
+    Private Shared Sub Line(inv As Form, code As String, quantity As String, Optional row As Integer = 0)
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        For Each c In {"Column1|" & code, "Column3|" & quantity}
+            Dim p = c.Split("|"c)
+            g.CurrentCell = g.Rows(row).Cells(p(0))
+            g.BeginEdit(True)
+            g.EditingControl.Text = p(1)
+            g.EndEdit()
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ' Save, then the stock panel's confirmation (Button8) when the stock is short; the invoice's number.
+    Private Shared Function Save(inv As Form) As Integer
+        Tool(inv, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        If Ctl(Of GroupBox)(inv, "GroupBox22").Visible Then Ctl(Of Button)(inv, "Button8").PerformClick()
+        Application.DoEvents()
+        Return Rows("select * from bill2").Max(Function(r) CInt(Val(r("bnumber"))))
+    End Function
+
+    ' The invoice of that number brought back by its number box, as Enter does.
+    Private Shared Sub BringBack(inv As Form, number As Integer)
+        Dim box = Tool(inv, "ToolStripTextBox1")
+        box.Text = CStr(number)
+        box.GetType().GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(box, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ' The sales journal rows (daily) of the invoice of that number.
+    Private Shared Function Journal(number As Integer) As List(Of DataRow)
+        Return Rows("select * from daily where daily7 in ('i1', 'i2', 'i18')").Where(Function(r) Val(r("daily8")) = number).ToList()
+    End Function
+
+    Private Shared Function Acc(number As String) As String
+        Return CStr(Rows("select * from treetable where anumber = @p0", number).Single()("acom"))
+    End Function
+
+    Private Shared Function Rows(sql As String, ParamArray values As String()) As List(Of DataRow)
+        Dim da As New SqlDataAdapter(sql, CSUD)
+        For i = 0 To values.Length - 1
+            da.SelectCommand.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        Dim ds As New DataSet
+        da.Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    ' The form of that class the action opens (Nothing if none).
+    Private Shared Function Open(name As String, action As Action) As Form
+        Dim was = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Return Application.OpenForms.Cast(Of Form)().Except(was).FirstOrDefault(Function(x) x.GetType().Name = name AndAlso x.Visible)
+    End Function
+
+    Private Shared Function Tool(f As Form, name As String) As ToolStripItem
+        Return AllControls(f).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).SelectMany(Function(i) Items(i)).First(Function(i) i.Name = name)
+    End Function
+
+    Private Shared Iterator Function Items(i As ToolStripItem) As IEnumerable(Of ToolStripItem)
+        Yield i
+        Dim menu = TryCast(i, ToolStripDropDownItem)
+        If menu IsNot Nothing Then
+            For Each child As ToolStripItem In menu.DropDownItems
+                For Each x In Items(child)
+                    Yield x
+                Next
+            Next
+        End If
+    End Function
+
+    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
+        Return CType(f.Controls.Find(name, True).First(), T)
+    End Function
+
+    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grandchild As Control In AllControls(child)
+                Yield grandchild
+            Next
+        Next
+    End Function
+
+    Private Shared Sub Raise(c As Control, method As String)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+End Class
