@@ -241,9 +241,9 @@ Partial Public Class Form103
                     Delet_record90(ACC_VAT11, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
                 End If
 
-                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", "")
+                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", customer1_name)
+                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", customer1_name)
+                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", customer1_name)
                 Delet_record90(m_discount, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
                 Delet_record90(m_discount, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
                 Delet_record90(m_discount, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)

@@ -185,10 +185,10 @@ Partial Public Class Form251
                 End If
 
                 ' The daily journal uses a different layout: daily7 holds the kind and daily8
-                ' the number. The last filter is an empty daily10 rather than bill40.
-                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", "")
+                ' the number. The last filter is daily10, the branch (bill40) the save wrote.
+                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", tb_middl)
+                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", tb_middl)
+                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", tb_middl)
                 Delet_record90(tb_10, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
                 Delet_record90(tb_10, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
                 Delet_record90(tb_10, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)

@@ -219,12 +219,12 @@ Partial Public Class Form263
                     Delet_record90(ACC_VAT11, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
                 End If
                 ' The daily table uses a different argument layout: daily7 holds the kind, daily8
-                ' the invoice number, and daily13 and daily10 must be empty. The bill40 value is
-                ' not passed here.
-                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", "")
+                ' the invoice number, daily13 must be empty and daily10 holds the branch (bill40),
+                ' as the save wrote it.
+                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", bnumber34)
+                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", bnumber34)
 
-                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", "")
+                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", bnumber34)
 
                 Delet_record90(bnumber41, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
                 Delet_record90(bnumber41, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)

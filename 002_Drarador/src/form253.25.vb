@@ -279,10 +279,10 @@ Partial Public Class form253
                 End If
 
                 ' The daily table uses a different column layout. daily7 holds the type, daily8
-                ' the invoice number, and both daily13 and daily10 must be empty text.
-                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", "")
-                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", "")
+                ' the invoice number, daily13 must be empty text and daily10 the branch (bill40).
+                Delet_record90("daily", "daily7", "i1", "daily8", now_number_bill, "daily13", "", "daily10", acc_id_nqdy2)
+                Delet_record90("daily", "daily7", "i2", "daily8", now_number_bill, "daily13", "", "daily10", acc_id_nqdy2)
+                Delet_record90("daily", "daily7", "i18", "daily8", now_number_bill, "daily13", "", "daily10", acc_id_nqdy2)
 
                 Delet_record90(acc_discout, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
                 Delet_record90(acc_discout, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
