@@ -2189,6 +2189,15 @@ Partial Public Class Form251
 
 
             End If
+            ' VAT is credited again as the save credits it (its rows were deleted above with the invoice's).
+            Dim tq_vat As Decimal = Label25.Text.Trim * TextBox1.Text.Trim
+            If bas653 = "1" AndAlso tq_vat > 0 Then
+                ACC_VAT = Modify_table(ComboBox15.Text)
+                ACC_VAT = Modify_table(ACC_VAT)
+                ACC_VAT = Modify_table(ACC_VAT)
+                Insert_record1(ACC_VAT, "0", CStr(tq_vat), TextBox2.Text.Trim, decl, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, TextBox4.Text.Trim, "", ToolStripLabel3.Text, "", "", "", "")
+                Insert_record9("daily", "0", CStr(tq_vat), ComboBox15.Text, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
+            End If
             ' Any difference between the header amount tq5 and the services total tq11 is credited
             ' to ComboBox7. Example: tq5 = 300 and tq11 = 120 give 180. With tq11 = 0 the whole
             ' 300 is credited. A negative tq11 posts nothing.
