@@ -565,6 +565,7 @@ Partial Public Class Form103
 
             If kk2 = "0" Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
+                TextBox2.Text = data_row2("acom")
                 TextBox20.Text = data_row2("trea11")
                 ' trea3 "0" leaves the payment type free, "1" fixes it to Cash, and 2 fixes it to
                 ' Credit.
@@ -582,7 +583,7 @@ Partial Public Class Form103
                 ' This stores the date that the currency handler later reuses.
                 datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
 
-                Prev(TextBox20.Text.Trim, datese22, ComboBox3.Text, now_orderz)
+                Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
 
                 ComboBox6.Text = data_row2("trea1")
 

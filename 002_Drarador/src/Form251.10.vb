@@ -460,6 +460,7 @@ Partial Public Class Form251
             ' branch, date string and trea1 combo.
             If kk2 = "0" Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
+                Me.TextBox2.Text = data_row2.Item("acom")
                 Me.TextBox20.Text = data_row2.Item("trea11")
                 ' trea3 0 leaves the payment mode open, 1 locks it to Cash and 2 to Credit. Any
                 ' other value leaves ComboBox1 untouched.
@@ -476,7 +477,7 @@ Partial Public Class Form251
                 ' "/" in a .NET format string is the current culture's date separator, so the
                 ' result follows the machine's regional settings.
                 datese22 = Format(Me.DateTimePicker1.Value, "yyyy/MM/dd")
-                Prev(TextBox20.Text.Trim, datese22, ComboBox3.Text, now_orderz)
+                Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
                 Me.ComboBox6.Text = data_row2.Item("trea1")
                 Me.ListBox2.Visible = False
             Else
