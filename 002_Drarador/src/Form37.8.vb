@@ -462,7 +462,7 @@ Partial Public Class Form37
     ''' when reselbox is empty.
     ''' </summary>
     Public Sub ToolStripCombo2()
-        Dim d As String
+        Dim d, d1 As String
         Try
 
             ' The lists are cleared first, so calling this again does not duplicate entries.
@@ -488,10 +488,11 @@ Partial Public Class Form37
                     ComboBox1.Items.Add("كل الفروع")
                 End If
                 ComboBox1.Items.Add(data_row13.Item("taa01"))
-                ' d keeps the second column of the row matching reselbox. If no row matches, d
-                ' stays Nothing and ToolStripComboBox2 is given no text.
-                If data_row13.Item("taa01") = reselbox Then
-
+                ' d1 and d keep the Arabic and English names of the row whose name in either language
+                ' is reselbox (Form72 offers the names of its interface's language). If no row matches,
+                ' both stay Nothing and the branch boxes are given no text.
+                If data_row13.Item("taa01") = reselbox Or data_row13.Item("taa02") = reselbox Then
+                    d1 = data_row13.Item("taa01")
                     d = data_row13.Item("taa02")
                 End If
             Next
@@ -499,7 +500,7 @@ Partial Public Class Form37
             ComboBox1.Text = "كل الفروع"
             ' branch_ar and branch_en are read back from the controls after their text is set.
             If reselbox <> "" Then
-                ToolStripComboBox1.Text = reselbox
+                ToolStripComboBox1.Text = d1
                 branch_ar = ToolStripComboBox1.Text
                 ToolStripComboBox2.Text = d
                 branch_en = ToolStripComboBox2.Text

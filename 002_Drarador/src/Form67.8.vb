@@ -327,7 +327,7 @@ Partial Public Class Form67
     End Sub
 
     Public Sub ToolStripCombo2()
-        Dim bb1 As String
+        Dim bb1, bb0 As String
         Try
             ToolStripComboBox1.Items.Clear()
             ToolStripComboBox2.Items.Clear()
@@ -347,13 +347,15 @@ Partial Public Class Form67
                 ToolStripComboBox1.Items.Add(data_row13("taa01"))
                 ComboBox1.Items.Add(data_row13("taa01"))
                 ToolStripComboBox2.Items.Add(data_row13("taa02"))
-                ' bb1 stays unset when no row matches reselbox, leaving the English box empty.
-                If data_row13("taa01") = reselbox Then
+                ' reselbox is a branch name in either language (Form72 offers the names of its
+                ' interface's language); bb0 and bb1 stay unset when no row matches, leaving the boxes empty.
+                If data_row13("taa01") = reselbox Or data_row13("taa02") = reselbox Then
+                    bb0 = data_row13("taa01")
                     bb1 = data_row13("taa02")
                 End If
             Next
             If reselbox <> "" Then
-                ToolStripComboBox1.Text = reselbox
+                ToolStripComboBox1.Text = bb0
                 branch_ar = ToolStripComboBox1.Text
                 ToolStripComboBox2.Text = bb1
                 branch_en = ToolStripComboBox2.Text
