@@ -112,6 +112,8 @@ Partial Public Class Form37
             Next
             coloring_rows_DataGridView(DataGridView1)
             AutoNumberDataGridRows(DataGridView1)
+            ' The totals and the change are worked out on the loaded lines, as a new bill's are.
+            tut()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4389")
         End Try

@@ -1929,16 +1929,16 @@ Partial Public Class Form67
     End Sub
 
     ''' <summary>
-    ''' Loads invoice TextBox4 of the branch in ToolStripComboBox1 from bill2 (the POS rows,
-    ''' bill31 = 2), putting back each field where saave took it from: the header from the last
-    ''' row, one grid line per row with its unit lists. An unknown number starts a new invoice
-    ''' (Label35). The invoice shown is then an old one (Stattt "O").
+    ''' Loads invoice TextBox4 of the branch in ToolStripComboBox1 from bill2 (this point of sale's
+    ''' rows, bill31 = 1 as its save writes them), putting back each field where saave took it
+    ''' from: the header from the last row, one grid line per row with its unit lists. An unknown
+    ''' number starts a new invoice (Label35). The invoice shown is then an old one (Stattt "O").
     ''' </summary>
     Private Sub TextBox4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.Leave
         Try
             If Val(TextBox4.Text.Trim) < 1 Then Exit Sub
             Dim ds As New DataSet
-            Dim da As New SqlDataAdapter("select * from bill2 where bnumber = @bnumber and bill40 = @bill40 and bill31 = '2' order by serial", CSUD)
+            Dim da As New SqlDataAdapter("select * from bill2 where bnumber = @bnumber and bill40 = @bill40 and bill31 = '1' order by serial", CSUD)
             da.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(Val(TextBox4.Text.Trim)))
             da.SelectCommand.Parameters.AddWithValue("@bill40", ToolStripComboBox1.Text.Trim)
             da.Fill(ds)
@@ -2022,6 +2022,8 @@ Partial Public Class Form67
             Next
             coloring_rows_DataGridView(DataGridView1)
             AutoNumberDataGridRows(DataGridView1)
+            ' The totals and the change are worked out on the loaded lines, as a new bill's are.
+            tut()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4389")
         End Try
