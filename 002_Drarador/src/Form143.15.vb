@@ -66,7 +66,7 @@ Partial Public Class Form143
                 End If
                 ' Each tier reads its own column per unit: consumer uses pro6, trem17 and trem23
                 ' for units 1 to 3. If t4 matches no unit, s3 stays 0.
-                If t3 = "مستهلك" Then
+                If t3 = "مستهلك" Or t3 = "Customer" Then
                     If u1 = t4 Then
                         s3 = data_row12.Item("pro6")
                     ElseIf u2 = t4 Then
@@ -86,7 +86,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "مفرق" Then
+                ElseIf t3 = "مفرق" Or t3 = "Retail" Then
                     If u1 = t4 Then
                         s3 = data_row12.Item("pro5")
                     ElseIf u2 = t4 Then
@@ -103,7 +103,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "تصدير" Then
+                ElseIf t3 = "تصدير" Or t3 = "Export" Then
                     If u1 = t4 Then
                         s3 = data_row12.Item("pro4")
                     ElseIf u2 = t4 Then
@@ -120,7 +120,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "موزع" Then
+                ElseIf t3 = "موزع" Or t3 = "Distributor" Then
                     If u1 = t4 Then
                         s3 = data_row12.Item("pro3")
                     ElseIf u2 = t4 Then
@@ -137,7 +137,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "1/2جملة" Then
+                ElseIf t3 = "1/2جملة" Or t3 = "Half wholesale" Then
                     If u1 = t4 Then
                         s3 = data_row12.Item("pro2")
                     ElseIf u2 = t4 Then
@@ -154,7 +154,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "جملة" Then
+                ElseIf t3 = "جملة" Or t3 = "Wholesale" Then
                     If u1 = t4 Then
                         s3 = data_row12.Item("pro1")
                     ElseIf u2 = t4 Then
@@ -171,7 +171,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "آخر بيع" Then
+                ElseIf t3 = "آخر بيع" Or t3 = "Last sale" Then
                     name2 = Modify_table(data_row12.Item("mcom"))
                     name2 = Modify_table(name2)
                     name2 = Modify_table(name2)
@@ -192,7 +192,7 @@ Partial Public Class Form143
                         data_row13 = data_set13.Tables(0).Rows(kk13)
                         d_price = data_row13.Item("ppu")
                     End If
-                ElseIf t3 = "السعر الوسطي" Then
+                ElseIf t3 = "السعر الوسطي" Or t3 = "Average price" Then
                     ' Cost is per unit 1. Unit 2 multiplies it by sub1 and unit 3 by sub2, so cost
                     ' 2 with sub1 12 gives 24. If t4 matches no unit, d_price is not assigned
                     ' here.
@@ -203,7 +203,7 @@ Partial Public Class Form143
                     ElseIf u3 = t4 Then
                         d_price = cost * s2
                     End If
-                ElseIf t3 = "آخر شراء" Then
+                ElseIf t3 = "آخر شراء" Or t3 = "Last purchase" Then
                     name2 = Modify_table(data_row12.Item("mcom"))
                     name2 = Modify_table(name2)
                     name2 = Modify_table(name2)
@@ -223,7 +223,7 @@ Partial Public Class Form143
                         data_row13 = data_set13.Tables(0).Rows(kk13)
                         d_price = data_row13.Item("ppu")
                     End If
-                ElseIf t3 = "سعرآخر بيع للزبون" Then
+                ElseIf t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer" Then
                     ' Finds this customer's cash and credit sales of the item, matched by ppu1,
                     ' and takes lpay from the latest one. If there are none, it falls back to the
                     ' item's pro6 as stored, whatever the pricing flag is.
@@ -302,7 +302,7 @@ Partial Public Class Form143
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     cost = data_row13.Item("mmed")
                 End If
-                If t3 = "مستهلك" Then
+                If t3 = "مستهلك" Or t3 = "Customer" Then
                     ' Pricing "0" takes the stored price. Pricing "1" applies it as a percent
                     ' markup on a positive cost, so cost 50 with pro6 20 gives 60.
                     If data_row12.Item("pricing") = "0" Then
@@ -314,7 +314,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "مفرق" Then
+                ElseIf t3 = "مفرق" Or t3 = "Retail" Then
                     If data_row12.Item("pricing") = "0" Then
                         d_price = data_row12.Item("pro5")
                     ElseIf data_row12.Item("pricing") = "1" Then
@@ -324,7 +324,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "تصدير" Then
+                ElseIf t3 = "تصدير" Or t3 = "Export" Then
                     If data_row12.Item("pricing") = "0" Then
                         d_price = data_row12.Item("pro4")
                     ElseIf data_row12.Item("pricing") = "1" Then
@@ -334,7 +334,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "موزع" Then
+                ElseIf t3 = "موزع" Or t3 = "Distributor" Then
                     If data_row12.Item("pricing") = "0" Then
                         d_price = data_row12.Item("pro3")
                     ElseIf data_row12.Item("pricing") = "1" Then
@@ -344,7 +344,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "1/2جملة" Then
+                ElseIf t3 = "1/2جملة" Or t3 = "Half wholesale" Then
                     If data_row12.Item("pricing") = "0" Then
                         d_price = data_row12.Item("pro2")
                     ElseIf data_row12.Item("pricing") = "1" Then
@@ -354,7 +354,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "جملة" Then
+                ElseIf t3 = "جملة" Or t3 = "Wholesale" Then
                     If data_row12.Item("pricing") = "0" Then
                         d_price = data_row12.Item("pro1")
                     ElseIf data_row12.Item("pricing") = "1" Then
@@ -364,7 +364,7 @@ Partial Public Class Form143
                             d_price = 0
                         End If
                     End If
-                ElseIf t3 = "آخر بيع" Then
+                ElseIf t3 = "آخر بيع" Or t3 = "Last sale" Then
                     name2 = Modify_table(data_row12.Item("mcom"))
                     name2 = Modify_table(name2)
                     name2 = Modify_table(name2)
@@ -383,9 +383,9 @@ Partial Public Class Form143
                         data_row13 = data_set13.Tables(0).Rows(kk13)
                         d_price = data_row13.Item("ppu")
                     End If
-                ElseIf t3 = "السعر الوسطي" Then
+                ElseIf t3 = "السعر الوسطي" Or t3 = "Average price" Then
                     d_price = cost
-                ElseIf t3 = "آخر شراء" Then
+                ElseIf t3 = "آخر شراء" Or t3 = "Last purchase" Then
                     name2 = Modify_table(data_row12.Item("mcom"))
                     name2 = Modify_table(name2)
                     name2 = Modify_table(name2)
@@ -404,7 +404,7 @@ Partial Public Class Form143
                         data_row13 = data_set13.Tables(0).Rows(kk13)
                         d_price = data_row13.Item("ppu")
                     End If
-                ElseIf t3 = "سعرآخر بيع للزبون" Then
+                ElseIf t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer" Then
                     ' Same lookup as in get_price_un: the customer's latest lpay, or pro6 from the
                     ' item row when none is found.
                     query34 = "select * from billt where acount = @t2 and bkind = 'مبيع آجل' and ppu1 = @t1 or acount = @t2 and bkind ='مبيع نقدي' and ppu1 = @t1 order by bdate,orderz asc"
