@@ -96,7 +96,7 @@ Public Class Form191
                 For i = 0 To kk1
                     data_row1 = data_set1.Tables(0).Rows(i)
                     DataGridView1.Rows(i).Cells("Column4").Value = i + 1
-                    DataGridView1.Rows(i).Cells("Column1").Value = Val(data_row1.Item("bdate"))
+                    DataGridView1.Rows(i).Cells("Column1").Value = data_row1.Item("bdate")
                     DataGridView1.Rows(i).Cells("Column7").Value = data_row1.Item("bnumber")
                     DataGridView1.Rows(i).Cells("Column2").Value = data_row1.Item("acount")
                     DataGridView1.Rows(i).Cells("Column5").Value = data_row1.Item("bill64")
