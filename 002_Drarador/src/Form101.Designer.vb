@@ -293,14 +293,14 @@ Partial Class Form101
         '
         Me.GroupBox6.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 0
         Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 8)
+        Me.Label30.Location = New System.Drawing.Point(8, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 1
@@ -308,7 +308,7 @@ Partial Class Form101
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(134, 8)
+        Me.Label51.Location = New System.Drawing.Point(134, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 2
@@ -316,7 +316,7 @@ Partial Class Form101
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(260, 8)
+        Me.Label52.Location = New System.Drawing.Point(260, 46)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 3
@@ -324,9 +324,9 @@ Partial Class Form101
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(386, 8)
+        Me.Label53.Location = New System.Drawing.Point(8, 20)
         Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(120, 20)
+        Me.Label53.Size = New System.Drawing.Size(372, 20)
         Me.Label53.TabIndex = 4
         Me.Label53.Text = ""
         '
@@ -334,14 +334,14 @@ Partial Class Form101
         '
         Me.GroupBox7.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 5
         Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(512, 8)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 6
@@ -349,7 +349,7 @@ Partial Class Form101
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(638, 8)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 7
@@ -357,7 +357,7 @@ Partial Class Form101
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(764, 8)
+        Me.Label56.Location = New System.Drawing.Point(260, 46)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 8
@@ -365,15 +365,15 @@ Partial Class Form101
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(8, 34)
+        Me.Label57.Location = New System.Drawing.Point(8, 20)
         Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(120, 20)
+        Me.Label57.Size = New System.Drawing.Size(372, 20)
         Me.Label57.TabIndex = 9
         Me.Label57.Text = ""
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(134, 34)
+        Me.Label58.Location = New System.Drawing.Point(8, 72)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 10
@@ -601,7 +601,7 @@ Partial Class Form101
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(326, 363)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 39
@@ -609,7 +609,7 @@ Partial Class Form101
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(432, 363)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 40
@@ -617,7 +617,7 @@ Partial Class Form101
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(538, 363)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 41
@@ -625,7 +625,7 @@ Partial Class Form101
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(644, 363)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 42
@@ -633,7 +633,7 @@ Partial Class Form101
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(750, 363)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 43
@@ -697,7 +697,7 @@ Partial Class Form101
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(644, 395)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 51
@@ -705,7 +705,7 @@ Partial Class Form101
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(750, 395)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 52
@@ -1263,9 +1263,9 @@ Partial Class Form101
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Label37)
-        Me.GroupBox1.Location = New System.Drawing.Point(748, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 121
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -1280,7 +1280,7 @@ Partial Class Form101
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(764, 866)
+        Me.Label35.Location = New System.Drawing.Point(134, 46)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 122
@@ -1288,7 +1288,7 @@ Partial Class Form101
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 892)
+        Me.Label36.Location = New System.Drawing.Point(260, 46)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 123
@@ -1509,7 +1509,7 @@ Partial Class Form101
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(8, 945)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 140
@@ -1643,15 +1643,15 @@ Partial Class Form101
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox5)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
+        Me.GroupBox6.Controls.Add(Me.Label30)
+        Me.GroupBox6.Controls.Add(Me.Label51)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.Label54)
+        Me.GroupBox7.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
@@ -1678,11 +1678,11 @@ Partial Class Form101
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
@@ -1690,8 +1690,8 @@ Partial Class Form101
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
         Me.Controls.Add(Me.Label75)
@@ -1755,8 +1755,8 @@ Partial Class Form101
         Me.Controls.Add(Me.Label25)
         Me.Controls.Add(Me.Label26)
         Me.Controls.Add(Me.Label27)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label36)
+        Me.GroupBox1.Controls.Add(Me.Label35)
+        Me.GroupBox1.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.Label39)
@@ -1770,7 +1770,7 @@ Partial Class Form101
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label16)
-        Me.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker2)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label22)

@@ -694,7 +694,7 @@ Partial Class Form14
         Me.GroupBox1.Controls.Add(Me.Label28)
         Me.GroupBox1.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 59
         Me.GroupBox1.Text = "حذف السند"
         Me.GroupBox1.Visible = False
@@ -709,7 +709,7 @@ Partial Class Form14
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(774, 274)
+        Me.Label30.Location = New System.Drawing.Point(260, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 60
@@ -717,7 +717,7 @@ Partial Class Form14
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(8, 480)
+        Me.Label29.Location = New System.Drawing.Point(134, 46)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 61
@@ -930,7 +930,7 @@ Partial Class Form14
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(764, 507)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 77
@@ -1054,14 +1054,14 @@ Partial Class Form14
         '
         Me.GroupBox6.Location = New System.Drawing.Point(554, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 90
         Me.GroupBox6.Text = "إضافة السند"
         Me.GroupBox6.Visible = False
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(638, 599)
+        Me.Label39.Location = New System.Drawing.Point(8, 46)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 91
@@ -1069,7 +1069,7 @@ Partial Class Form14
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(764, 599)
+        Me.Label51.Location = New System.Drawing.Point(134, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 92
@@ -1077,15 +1077,15 @@ Partial Class Form14
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(8, 625)
+        Me.Label52.Location = New System.Drawing.Point(8, 20)
         Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(120, 20)
+        Me.Label52.Size = New System.Drawing.Size(372, 20)
         Me.Label52.TabIndex = 93
         Me.Label52.Text = ""
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(134, 625)
+        Me.Label53.Location = New System.Drawing.Point(260, 46)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 94
@@ -1093,16 +1093,16 @@ Partial Class Form14
         '
         'GroupBox7
         '
-        Me.GroupBox7.Location = New System.Drawing.Point(760, 8)
+        Me.GroupBox7.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 95
         Me.GroupBox7.Text = "تخزين التعديلات"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(260, 625)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 96
@@ -1110,7 +1110,7 @@ Partial Class Form14
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(386, 625)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 97
@@ -1118,15 +1118,15 @@ Partial Class Form14
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(512, 625)
+        Me.Label56.Location = New System.Drawing.Point(8, 20)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.Size = New System.Drawing.Size(372, 20)
         Me.Label56.TabIndex = 98
         Me.Label56.Text = ""
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(638, 625)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 99
@@ -1134,7 +1134,7 @@ Partial Class Form14
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(764, 625)
+        Me.Label58.Location = New System.Drawing.Point(8, 72)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 100
@@ -1363,7 +1363,7 @@ Partial Class Form14
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(8, 911)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 128
@@ -1371,7 +1371,7 @@ Partial Class Form14
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(114, 911)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 129
@@ -1379,7 +1379,7 @@ Partial Class Form14
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(220, 911)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 130
@@ -1387,7 +1387,7 @@ Partial Class Form14
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(326, 911)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 131
@@ -1395,7 +1395,7 @@ Partial Class Form14
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(432, 911)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 132
@@ -1451,7 +1451,7 @@ Partial Class Form14
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(220, 943)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 139
@@ -1459,7 +1459,7 @@ Partial Class Form14
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(326, 943)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 140
@@ -1559,8 +1559,8 @@ Partial Class Form14
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.DataGrid1)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox1.Controls.Add(Me.Label30)
+        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
@@ -1573,7 +1573,7 @@ Partial Class Form14
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label44)
-        Me.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker2)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label22)
@@ -1585,15 +1585,15 @@ Partial Class Form14
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label49)
-        Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
+        Me.GroupBox6.Controls.Add(Me.Label39)
+        Me.GroupBox6.Controls.Add(Me.Label51)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.Label54)
+        Me.GroupBox7.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
@@ -1619,19 +1619,19 @@ Partial Class Form14
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
         Me.Controls.Add(Me.Button13)
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Menu = Me.MainMenu1
         Me.Name = "Form14"

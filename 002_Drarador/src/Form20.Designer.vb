@@ -273,7 +273,7 @@ Partial Class Form20
         Me.GroupBox11.Controls.Add(Me.Label56)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox11.TabIndex = 6
         Me.GroupBox11.Text = "حذف السند"
         Me.GroupBox11.Visible = False
@@ -288,7 +288,7 @@ Partial Class Form20
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(764, 8)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 7
@@ -296,7 +296,7 @@ Partial Class Form20
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(8, 34)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 8
@@ -304,7 +304,7 @@ Partial Class Form20
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(134, 34)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 9
@@ -312,7 +312,7 @@ Partial Class Form20
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(260, 34)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 10
@@ -320,7 +320,7 @@ Partial Class Form20
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(366, 34)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 11
@@ -521,7 +521,7 @@ Partial Class Form20
         Me.GroupBox5.Controls.Add(Me.Label33)
         Me.GroupBox5.Location = New System.Drawing.Point(150, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox5.TabIndex = 32
         Me.GroupBox5.Text = "إضافة السند"
         Me.GroupBox5.Visible = False
@@ -539,7 +539,7 @@ Partial Class Form20
         Me.GroupBox6.Controls.Add(Me.Label37)
         Me.GroupBox6.Location = New System.Drawing.Point(292, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox6.TabIndex = 33
         Me.GroupBox6.Text = "تخزين التعديلات"
         Me.GroupBox6.Visible = False
@@ -636,7 +636,7 @@ Partial Class Form20
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(592, 416)
+        Me.Label35.Location = New System.Drawing.Point(134, 46)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 43
@@ -644,7 +644,7 @@ Partial Class Form20
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(718, 416)
+        Me.Label34.Location = New System.Drawing.Point(8, 46)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 44
@@ -652,7 +652,7 @@ Partial Class Form20
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(844, 416)
+        Me.Label39.Location = New System.Drawing.Point(134, 46)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 45
@@ -693,7 +693,7 @@ Partial Class Form20
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(8, 482)
+        Me.Label40.Location = New System.Drawing.Point(260, 46)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 48
@@ -701,7 +701,7 @@ Partial Class Form20
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(134, 482)
+        Me.Label38.Location = New System.Drawing.Point(8, 46)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 49
@@ -709,7 +709,7 @@ Partial Class Form20
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(260, 482)
+        Me.Label41.Location = New System.Drawing.Point(8, 72)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 50
@@ -892,7 +892,7 @@ Partial Class Form20
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(326, 710)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 72
@@ -900,7 +900,7 @@ Partial Class Form20
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(432, 710)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 73
@@ -908,7 +908,7 @@ Partial Class Form20
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(538, 710)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 74
@@ -916,7 +916,7 @@ Partial Class Form20
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(644, 710)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 75
@@ -924,7 +924,7 @@ Partial Class Form20
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(750, 710)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 76
@@ -1114,7 +1114,7 @@ Partial Class Form20
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 860)
+        Me.Label36.Location = New System.Drawing.Point(260, 46)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 95
@@ -1208,11 +1208,11 @@ Partial Class Form20
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Button18)
-        Me.Controls.Add(Me.Button17)
+        Me.GroupBox11.Controls.Add(Me.Label54)
+        Me.GroupBox11.Controls.Add(Me.Label55)
+        Me.GroupBox11.Controls.Add(Me.Label57)
+        Me.GroupBox11.Controls.Add(Me.Button18)
+        Me.GroupBox11.Controls.Add(Me.Button17)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.TextBox7)
         Me.Controls.Add(Me.DateTimePicker1)
@@ -1241,12 +1241,12 @@ Partial Class Form20
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Label28)
         Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label34)
-        Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label41)
+        Me.GroupBox5.Controls.Add(Me.Label35)
+        Me.GroupBox5.Controls.Add(Me.Label34)
+        Me.GroupBox6.Controls.Add(Me.Label39)
+        Me.GroupBox6.Controls.Add(Me.Label40)
+        Me.GroupBox6.Controls.Add(Me.Label38)
+        Me.GroupBox6.Controls.Add(Me.Label41)
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.Label43)
@@ -1265,11 +1265,11 @@ Partial Class Form20
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox6.Controls.Add(Me.Button5)
+        Me.GroupBox6.Controls.Add(Me.Button6)
+        Me.GroupBox6.Controls.Add(Me.Button7)
+        Me.GroupBox5.Controls.Add(Me.Button8)
+        Me.GroupBox5.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
@@ -1287,7 +1287,7 @@ Partial Class Form20
         Me.Controls.Add(Me.Label26)
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.Label32)
-        Me.Controls.Add(Me.Label36)
+        Me.GroupBox5.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.TextBox4)
         Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.Label16)

@@ -254,7 +254,7 @@ Partial Class Form6
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(8, 33)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 0
@@ -262,7 +262,7 @@ Partial Class Form6
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(114, 33)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 1
@@ -326,7 +326,7 @@ Partial Class Form6
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(8, 65)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 9
@@ -334,7 +334,7 @@ Partial Class Form6
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(114, 65)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 10
@@ -681,7 +681,7 @@ Partial Class Form6
         Me.GroupBox1.Controls.Add(Me.Label28)
         Me.GroupBox1.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 53
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -696,7 +696,7 @@ Partial Class Form6
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(764, 453)
+        Me.Label30.Location = New System.Drawing.Point(134, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 54
@@ -704,7 +704,7 @@ Partial Class Form6
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(8, 479)
+        Me.Label29.Location = New System.Drawing.Point(8, 46)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 55
@@ -1242,7 +1242,7 @@ Partial Class Form6
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(134, 729)
+        Me.Label40.Location = New System.Drawing.Point(260, 46)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 110
@@ -1318,14 +1318,14 @@ Partial Class Form6
         '
         Me.GroupBox6.Location = New System.Drawing.Point(570, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 118
         Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(134, 795)
+        Me.Label52.Location = New System.Drawing.Point(8, 46)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 119
@@ -1333,7 +1333,7 @@ Partial Class Form6
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(260, 795)
+        Me.Label53.Location = New System.Drawing.Point(134, 46)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 120
@@ -1341,15 +1341,15 @@ Partial Class Form6
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(386, 795)
+        Me.Label54.Location = New System.Drawing.Point(8, 20)
         Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(120, 20)
+        Me.Label54.Size = New System.Drawing.Size(372, 20)
         Me.Label54.TabIndex = 121
         Me.Label54.Text = ""
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(512, 795)
+        Me.Label55.Location = New System.Drawing.Point(260, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 122
@@ -1357,16 +1357,16 @@ Partial Class Form6
         '
         'GroupBox7
         '
-        Me.GroupBox7.Location = New System.Drawing.Point(776, 33)
+        Me.GroupBox7.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 123
         Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(638, 795)
+        Me.Label56.Location = New System.Drawing.Point(134, 46)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 124
@@ -1374,7 +1374,7 @@ Partial Class Form6
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(764, 795)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 125
@@ -1382,15 +1382,15 @@ Partial Class Form6
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(8, 821)
+        Me.Label58.Location = New System.Drawing.Point(8, 20)
         Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(120, 20)
+        Me.Label58.Size = New System.Drawing.Size(372, 20)
         Me.Label58.TabIndex = 126
         Me.Label58.Text = ""
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(134, 821)
+        Me.Label59.Location = New System.Drawing.Point(8, 72)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 127
@@ -1398,7 +1398,7 @@ Partial Class Form6
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(260, 821)
+        Me.Label44.Location = New System.Drawing.Point(8, 46)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 128
@@ -1620,7 +1620,7 @@ Partial Class Form6
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(114, 1150)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 155
@@ -1628,7 +1628,7 @@ Partial Class Form6
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(220, 1150)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 156
@@ -1636,7 +1636,7 @@ Partial Class Form6
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(326, 1150)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 157
@@ -1667,8 +1667,8 @@ Partial Class Form6
         Me.Controls.Add(Me.GroupBox7)
         Me.Controls.Add(Me.GroupBox8)
         Me.Controls.Add(Me.GroupBox10)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
@@ -1676,8 +1676,8 @@ Partial Class Form6
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label75)
         Me.Controls.Add(Me.Label77)
@@ -1717,8 +1717,8 @@ Partial Class Form6
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label22)
         Me.Controls.Add(Me.Label20)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox1.Controls.Add(Me.Label30)
+        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
@@ -1768,22 +1768,22 @@ Partial Class Form6
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
+        Me.GroupBox1.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label49)
         Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
-        Me.Controls.Add(Me.Label59)
-        Me.Controls.Add(Me.Label44)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox6.Controls.Add(Me.Label54)
+        Me.GroupBox6.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
+        Me.GroupBox7.Controls.Add(Me.Label59)
+        Me.GroupBox7.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.Label48)
@@ -1808,9 +1808,9 @@ Partial Class Form6
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Form6"

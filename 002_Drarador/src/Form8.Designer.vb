@@ -652,14 +652,14 @@ Partial Class Form8
         '
         Me.GroupBox6.Location = New System.Drawing.Point(478, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 52
         Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(134, 469)
+        Me.Label2.Location = New System.Drawing.Point(8, 46)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 53
@@ -667,7 +667,7 @@ Partial Class Form8
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(260, 469)
+        Me.Label51.Location = New System.Drawing.Point(134, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 54
@@ -675,15 +675,15 @@ Partial Class Form8
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(386, 469)
+        Me.Label52.Location = New System.Drawing.Point(8, 20)
         Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(120, 20)
+        Me.Label52.Size = New System.Drawing.Size(372, 20)
         Me.Label52.TabIndex = 55
         Me.Label52.Text = ""
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(512, 469)
+        Me.Label53.Location = New System.Drawing.Point(260, 46)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 56
@@ -691,16 +691,16 @@ Partial Class Form8
         '
         'GroupBox7
         '
-        Me.GroupBox7.Location = New System.Drawing.Point(684, 33)
+        Me.GroupBox7.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 57
         Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(638, 469)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 58
@@ -708,7 +708,7 @@ Partial Class Form8
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(764, 469)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 59
@@ -716,15 +716,15 @@ Partial Class Form8
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(8, 495)
+        Me.Label56.Location = New System.Drawing.Point(8, 20)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.Size = New System.Drawing.Size(372, 20)
         Me.Label56.TabIndex = 60
         Me.Label56.Text = ""
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(134, 495)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 61
@@ -732,7 +732,7 @@ Partial Class Form8
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(260, 495)
+        Me.Label58.Location = New System.Drawing.Point(8, 72)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 62
@@ -740,7 +740,7 @@ Partial Class Form8
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(386, 495)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 63
@@ -748,7 +748,7 @@ Partial Class Form8
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(492, 495)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 64
@@ -756,7 +756,7 @@ Partial Class Form8
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(598, 495)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 65
@@ -764,7 +764,7 @@ Partial Class Form8
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(704, 495)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 66
@@ -772,7 +772,7 @@ Partial Class Form8
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(810, 495)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 67
@@ -820,7 +820,7 @@ Partial Class Form8
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(538, 527)
+        Me.Button17.Location = New System.Drawing.Point(260, 46)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 73
@@ -1067,7 +1067,7 @@ Partial Class Form8
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(8, 743)
+        Me.Label30.Location = New System.Drawing.Point(134, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 99
@@ -1075,7 +1075,7 @@ Partial Class Form8
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(134, 743)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 100
@@ -1192,7 +1192,7 @@ Partial Class Form8
         Me.GroupBox1.Controls.Add(Me.Label28)
         Me.GroupBox1.Location = New System.Drawing.Point(562, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 80)
         Me.GroupBox1.TabIndex = 109
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -1316,26 +1316,26 @@ Partial Class Form8
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label50)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox6.Controls.Add(Me.Label2)
+        Me.GroupBox6.Controls.Add(Me.Label51)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.Label54)
+        Me.GroupBox7.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
         Me.Controls.Add(Me.Button13)
         Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button17)
         Me.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
@@ -1359,8 +1359,8 @@ Partial Class Form8
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label71)
         Me.Controls.Add(Me.Label29)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Label30)
+        Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label4)

@@ -262,7 +262,7 @@ Partial Class Form9
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(220, 8)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 2
@@ -270,7 +270,7 @@ Partial Class Form9
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(326, 8)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 3
@@ -464,16 +464,16 @@ Partial Class Form9
         '
         'GroupBox6
         '
-        Me.GroupBox6.Location = New System.Drawing.Point(626, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 27
         Me.GroupBox6.Text = "إضافة السند"
         Me.GroupBox6.Visible = False
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(134, 98)
+        Me.Label30.Location = New System.Drawing.Point(8, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 28
@@ -481,7 +481,7 @@ Partial Class Form9
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(260, 98)
+        Me.Label51.Location = New System.Drawing.Point(134, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 29
@@ -489,7 +489,7 @@ Partial Class Form9
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(386, 98)
+        Me.Label52.Location = New System.Drawing.Point(260, 46)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 30
@@ -497,9 +497,9 @@ Partial Class Form9
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(512, 98)
+        Me.Label53.Location = New System.Drawing.Point(8, 20)
         Me.Label53.Name = "Label53"
-        Me.Label53.Size = New System.Drawing.Size(120, 20)
+        Me.Label53.Size = New System.Drawing.Size(372, 20)
         Me.Label53.TabIndex = 31
         Me.Label53.Text = ""
         '
@@ -507,14 +507,14 @@ Partial Class Form9
         '
         Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 32
         Me.GroupBox7.Text = "تخزين التعديلات"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(638, 98)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 33
@@ -522,7 +522,7 @@ Partial Class Form9
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(764, 98)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 34
@@ -530,7 +530,7 @@ Partial Class Form9
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(8, 124)
+        Me.Label56.Location = New System.Drawing.Point(260, 46)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 35
@@ -538,15 +538,15 @@ Partial Class Form9
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(134, 124)
+        Me.Label57.Location = New System.Drawing.Point(8, 20)
         Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(120, 20)
+        Me.Label57.Size = New System.Drawing.Size(372, 20)
         Me.Label57.TabIndex = 36
         Me.Label57.Text = ""
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(260, 124)
+        Me.Label58.Location = New System.Drawing.Point(8, 72)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 37
@@ -767,7 +767,7 @@ Partial Class Form9
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(220, 528)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 64
@@ -775,7 +775,7 @@ Partial Class Form9
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(326, 528)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 65
@@ -783,7 +783,7 @@ Partial Class Form9
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(432, 528)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 66
@@ -791,7 +791,7 @@ Partial Class Form9
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(538, 528)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 67
@@ -799,7 +799,7 @@ Partial Class Form9
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(644, 528)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 68
@@ -1220,9 +1220,9 @@ Partial Class Form9
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Label37)
-        Me.GroupBox1.Location = New System.Drawing.Point(684, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 120
         Me.GroupBox1.Text = "حذف السند"
         Me.GroupBox1.Visible = False
@@ -1237,7 +1237,7 @@ Partial Class Form9
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(764, 935)
+        Me.Label35.Location = New System.Drawing.Point(134, 46)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 121
@@ -1245,7 +1245,7 @@ Partial Class Form9
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 961)
+        Me.Label36.Location = New System.Drawing.Point(260, 46)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 122
@@ -1469,7 +1469,7 @@ Partial Class Form9
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(386, 1088)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 140
@@ -1604,8 +1604,8 @@ Partial Class Form9
         Me.Controls.Add(Me.GroupBox5)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
         Me.Controls.Add(Me.Label75)
@@ -1626,15 +1626,15 @@ Partial Class Form9
         Me.Controls.Add(Me.Button21)
         Me.Controls.Add(Me.Button22)
         Me.Controls.Add(Me.Label83)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
+        Me.GroupBox6.Controls.Add(Me.Label30)
+        Me.GroupBox6.Controls.Add(Me.Label51)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.Label54)
+        Me.GroupBox7.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
@@ -1659,11 +1659,11 @@ Partial Class Form9
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
@@ -1713,8 +1713,8 @@ Partial Class Form9
         Me.Controls.Add(Me.Label25)
         Me.Controls.Add(Me.Label26)
         Me.Controls.Add(Me.Label27)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label36)
+        Me.GroupBox1.Controls.Add(Me.Label35)
+        Me.GroupBox1.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label38)
@@ -1730,7 +1730,7 @@ Partial Class Form9
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label16)
-        Me.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker2)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label22)

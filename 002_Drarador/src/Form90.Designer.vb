@@ -302,7 +302,7 @@ Partial Class Form90
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(644, 33)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 6
@@ -310,7 +310,7 @@ Partial Class Form90
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(750, 33)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 7
@@ -974,9 +974,9 @@ Partial Class Form90
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(748, 33)
+        Me.GroupBox1.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 90
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -991,7 +991,7 @@ Partial Class Form90
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(260, 643)
+        Me.Label30.Location = New System.Drawing.Point(260, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 91
@@ -999,7 +999,7 @@ Partial Class Form90
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(386, 643)
+        Me.Label29.Location = New System.Drawing.Point(134, 46)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 92
@@ -1216,7 +1216,7 @@ Partial Class Form90
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(638, 770)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 109
@@ -1322,16 +1322,16 @@ Partial Class Form90
         '
         'GroupBox6
         '
-        Me.GroupBox6.Location = New System.Drawing.Point(620, 33)
+        Me.GroupBox6.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 121
         Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(260, 862)
+        Me.Label2.Location = New System.Drawing.Point(8, 46)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 122
@@ -1339,7 +1339,7 @@ Partial Class Form90
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(386, 862)
+        Me.Label51.Location = New System.Drawing.Point(134, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 123
@@ -1347,15 +1347,15 @@ Partial Class Form90
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(512, 862)
+        Me.Label52.Location = New System.Drawing.Point(8, 20)
         Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(120, 20)
+        Me.Label52.Size = New System.Drawing.Size(372, 20)
         Me.Label52.TabIndex = 124
         Me.Label52.Text = ""
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(638, 862)
+        Me.Label53.Location = New System.Drawing.Point(260, 46)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 125
@@ -1365,14 +1365,14 @@ Partial Class Form90
         '
         Me.GroupBox7.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 126
         Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(764, 862)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 127
@@ -1380,7 +1380,7 @@ Partial Class Form90
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(8, 888)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 128
@@ -1388,15 +1388,15 @@ Partial Class Form90
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(134, 888)
+        Me.Label56.Location = New System.Drawing.Point(8, 20)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.Size = New System.Drawing.Size(372, 20)
         Me.Label56.TabIndex = 129
         Me.Label56.Text = ""
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(260, 888)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 130
@@ -1404,7 +1404,7 @@ Partial Class Form90
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(386, 888)
+        Me.Label58.Location = New System.Drawing.Point(8, 72)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 131
@@ -1625,7 +1625,7 @@ Partial Class Form90
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(326, 1217)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 159
@@ -1633,7 +1633,7 @@ Partial Class Form90
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(432, 1217)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 160
@@ -1641,7 +1641,7 @@ Partial Class Form90
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(538, 1217)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 161
@@ -1649,7 +1649,7 @@ Partial Class Form90
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(644, 1217)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 162
@@ -1657,7 +1657,7 @@ Partial Class Form90
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(750, 1217)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 163
@@ -1742,8 +1742,8 @@ Partial Class Form90
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
         Me.Controls.Add(Me.Label75)
@@ -1821,8 +1821,8 @@ Partial Class Form90
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox1.Controls.Add(Me.Label30)
+        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label36)
@@ -1837,7 +1837,7 @@ Partial Class Form90
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label39)
@@ -1848,15 +1848,15 @@ Partial Class Form90
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label50)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
+        Me.GroupBox6.Controls.Add(Me.Label2)
+        Me.GroupBox6.Controls.Add(Me.Label51)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.Label54)
+        Me.GroupBox7.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.Label59)
@@ -1882,11 +1882,11 @@ Partial Class Form90
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.ComboBox6)
         Me.Controls.Add(Me.MenuStrip1)
