@@ -90,16 +90,16 @@ Partial Class Form17
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(8, 8)
+        Me.ListBox2.Location = New System.Drawing.Point(406, 442)
         Me.ListBox2.Name = "ListBox2"
-        Me.ListBox2.Size = New System.Drawing.Size(200, 95)
-        Me.ListBox2.TabIndex = 0
+        Me.ListBox2.Size = New System.Drawing.Size(150, 69)
+        Me.ListBox2.TabIndex = 22
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(214, 8)
+        Me.ListBox1.Location = New System.Drawing.Point(562, 442)
         Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(200, 95)
+        Me.ListBox1.Size = New System.Drawing.Size(150, 69)
         Me.ListBox1.TabIndex = 1
         '
         'Label8
@@ -269,7 +269,7 @@ Partial Class Form17
         Me.GroupBox1.Location = New System.Drawing.Point(406, 442)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(312, 74)
-        Me.GroupBox1.TabIndex = 22
+        Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.Text = ""
         '
         'RadioButton1
