@@ -57,6 +57,7 @@ Partial Class Form251
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -429,6 +430,7 @@ Partial Class Form251
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.Column11 = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Column18 = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Column10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -710,7 +712,7 @@ Partial Class Form251
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem, Me.ToolStripMenuItem14, Me.ToolStripMenuItem21, Me.ToolStripMenuItem22, Me.ToolStripMenuItem23, Me.ToolStripMenuItem24, Me.ToolStripMenuItem25, Me.ToolStripMenuItem26, Me.ToolStripMenuItemb1, Me.ToolStripMenuItem27, Me.ToolStripSplitButton3, Me.ToolStripLabel6, Me.ToolStripComboBox2, Me.ToolStripLabel7, Me.ToolStripButton1, Me.ToolStripTextBox1, Me.ToolStripButton10, Me.ToolStripComboBox3, Me.ToolStripButton4, Me.ToolStripComboBox4, Me.ToolStripLabel8, Me.ToolStripLabel9, Me.ToolStripButton14, Me.ToolStripButton2, Me.ToolStripLabel3, Me.ToolStripButton5, Me.ToolStripButton11, Me.ToolStripComboBox1, Me.ToolStripButton3, Me.ToolStripLabel4, Me.ToolStripLabel5, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripButton9})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem, Me.ToolStripMenuItem14, Me.ToolStripMenuItem21, Me.ToolStripMenuItem22, Me.ToolStripMenuItem23, Me.ToolStripMenuItem24, Me.ToolStripMenuItem25, Me.ToolStripMenuItem26, Me.ToolStripMenuItemb1, Me.ToolStripMenuItem27, Me.ToolStripMenuItem29, Me.ToolStripMenuItem33, Me.ToolStripSplitButton3, Me.ToolStripLabel6, Me.ToolStripComboBox2, Me.ToolStripLabel7, Me.ToolStripButton1, Me.ToolStripTextBox1, Me.ToolStripButton10, Me.ToolStripComboBox3, Me.ToolStripButton4, Me.ToolStripComboBox4, Me.ToolStripLabel8, Me.ToolStripLabel9, Me.ToolStripButton14, Me.ToolStripButton2, Me.ToolStripLabel3, Me.ToolStripButton5, Me.ToolStripButton11, Me.ToolStripComboBox1, Me.ToolStripButton3, Me.ToolStripLabel4, Me.ToolStripLabel5, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripButton8, Me.ToolStripButton9})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(990, 25)
@@ -766,11 +768,15 @@ Partial Class Form251
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
         Me.ToolStripMenuItem27.Text = "التقريب"
         '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator2, Me.ToolStripMenuItem8, Me.ToolStripMenuItem9, Me.ToolStripSeparator3, Me.ToolStripMenuItem10, Me.ToolStripMenuItem11, Me.ToolStripSeparator4, Me.ToolStripMenuItem12, Me.ToolStripMenuItem13, Me.ToolStripMenuItem18, Me.ToolStripMenuItem15, Me.ToolStripMenuItem16, Me.ToolStripMenuItem17, Me.ToolStripMenuItem20, Me.ToolStripMenuItem19, Me.ToolStripSeparator5, Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripMenuItem7})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        '
         'ToolStripSplitButton3
         '
-        Me.ToolStripSplitButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem29, Me.ToolStripMenuItem33, Me.ToolStripSeparator2, Me.ToolStripMenuItem8, Me.ToolStripMenuItem9, Me.ToolStripSeparator3, Me.ToolStripMenuItem10, Me.ToolStripMenuItem11, Me.ToolStripSeparator4, Me.ToolStripMenuItem12, Me.ToolStripMenuItem13, Me.ToolStripMenuItem18, Me.ToolStripMenuItem15, Me.ToolStripMenuItem16, Me.ToolStripMenuItem17, Me.ToolStripMenuItem20, Me.ToolStripMenuItem19, Me.ToolStripSeparator5, Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripMenuItem7})
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "الأسعار"
+        Me.ToolStripSplitButton3.Text = "طباعة"
         '
         'ToolStripMenuItem29
         '
@@ -3024,6 +3030,7 @@ Partial Class Form251
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column15, Me.Column25, Me.Column12, Me.Column13, Me.Column21, Me.Column56, Me.Column22, Me.Column23, Me.Column61, Me.Column57, Me.Column3, Me.Column14, Me.Column4, Me.Column19, Me.Column7, Me.Column8, Me.Column9, Me.Column29, Me.Column10, Me.Column43, Me.Column5, Me.Column44, Me.Column49, Me.Column55, Me.Column17, Me.Column11, Me.Column18, Me.Column6, Me.Column20, Me.Column24, Me.Column26, Me.Column27, Me.Column28, Me.Column60, Me.Column62, Me.Column68, Me.Column69, Me.Column63, Me.Column64, Me.Column65, Me.Column66, Me.Column67, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12, Me.CalendarColumn1, Me.Column16})
         Me.DataGridView1.Location = New System.Drawing.Point(8, 2199)
+        Me.DataGridView1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
         Me.DataGridView1.TabIndex = 190

@@ -62,6 +62,7 @@ Partial Class form253
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -81,6 +82,7 @@ Partial Class form253
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.Column11 = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Column18 = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -667,6 +669,7 @@ Partial Class form253
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column11, Me.Column18, Me.Column1, Me.Column2, Me.Column26, Me.Column27, Me.Column28, Me.Column60, Me.Column62, Me.Column68, Me.Column69, Me.Column63, Me.Column64, Me.Column65, Me.Column66, Me.Column67, Me.Column10, Me.Column4, Me.Column19, Me.Column8, Me.Column7, Me.Column29, Me.Column55, Me.Column9, Me.Column3, Me.Column14, Me.Column44, Me.Column43, Me.Column49, Me.Column15, Me.Column6, Me.Column5, Me.Column20, Me.Column12, Me.Column13, Me.Column21, Me.Column56, Me.Column22, Me.Column23, Me.Column61, Me.Column57, Me.Column24, Me.Column17, Me.Column25})
         Me.DataGridView1.Location = New System.Drawing.Point(8, 141)
+        Me.DataGridView1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
         Me.DataGridView1.TabIndex = 10
@@ -3076,11 +3079,15 @@ Partial Class form253
         Me.ToolStripMenuItem27.Name = "ToolStripMenuItem27"
         Me.ToolStripMenuItem27.Text = "التقريب"
         '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripMenuItem8, Me.ToolStripMenuItem9, Me.ToolStripMenuItem10, Me.ToolStripMenuItem11})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        '
         'ToolStripSplitButton3
         '
-        Me.ToolStripSplitButton3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripMenuItem8, Me.ToolStripMenuItem9, Me.ToolStripMenuItem10, Me.ToolStripMenuItem11})
         Me.ToolStripSplitButton3.Name = "ToolStripSplitButton3"
-        Me.ToolStripSplitButton3.Text = "الأسعار"
+        Me.ToolStripSplitButton3.Text = "طباعة"
         '
         'ToolStripMenuItem1
         '

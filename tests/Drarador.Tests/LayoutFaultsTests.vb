@@ -1,0 +1,63 @@
+' Issue 39: layouts written since the first commit. The price levels of the sales invoice (Form103) stand in the
+' grid's menu, not in the print button, whose every item prints with the item's text.
+<Collection("program")>
+Public Class LayoutFaultsTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Invoices > sales invoice (Form103, as the invoice options choose it, with their accounts linked to a sales
+    ' account): the wholesale price item, as a chosen item's prices name it, puts its price on the line and prints
+    ' nothing.
+    <Fact>
+    Public Sub APriceLevelItemDoesNotPrint()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            If Count("select * from stores1") = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+            If Count("select * from treetable where anumber = '3903'") = 0 Then
+                ProgramFixture.ClickMenu(f, "ButtonItem0201")
+                Dim a = Application.OpenForms.OfType(Of Form113)().Single()
+                a.ToolStripButton1.PerformClick()
+                a.TextBox1.Text = "3903" : a.TextBox2.Text = "B39 مبيعات" : a.ComboBox1.Text = "متاجرة"
+                a.ToolStripButton2.PerformClick()
+                a.Close()
+            End If
+            Dim acc = Text("select acom from treetable where anumber = '3903'")
+            Dim was = {bas750, bas653, bas785, m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas656, bas410, bas411, bas412, bas413, bas334, bas338, bas38}
+            bas750 = "0" : bas653 = "1" : bas785 = "0" : m_sel = acc : m_sdis_s = acc : m_tran_s = acc : d_payment = acc : selbox = acc
+            bas656 = acc : bas410 = acc : bas411 = acc : bas412 = acc : bas413 = acc : bas334 = "0" : bas338 = "0" : bas38 = acc
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0402")
+                Dim inv = Application.OpenForms.OfType(Of Form103)().Single()
+                Assert.True(inv.DataGridView1.Rows.Count > 0, String.Join(" | ", boxes.Texts))
+                inv.DataGridView1.CurrentCell = inv.DataGridView1.Rows(0).Cells("Column7")
+                inv.ToolStripMenuItem1.Text = "جملة : 4"
+                boxes.Texts.Clear()
+                inv.ToolStripMenuItem1.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(4.0, CDbl(inv.DataGridView1.Rows(0).Cells("Column7").Value))
+                Assert.True(boxes.Texts.Count = 0, String.Join(" | ", boxes.Texts))
+            Finally
+                bas750 = was(0) : bas653 = was(1) : bas785 = was(2) : m_sel = was(3) : m_sdis_s = was(4) : m_tran_s = was(5)
+                d_payment = was(6) : selbox = was(7) : bas656 = was(8) : bas410 = was(9) : bas411 = was(10) : bas412 = was(11)
+                bas413 = was(12) : bas334 = was(13) : bas338 = was(14) : bas38 = was(15)
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Function Count(sql As String) As Integer
+        Dim ds As New DataSet
+        Call New SqlClient.SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Count
+    End Function
+
+    Private Shared Function Text(sql As String) As String
+        Dim ds As New DataSet
+        Call New SqlClient.SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return CStr(ds.Tables(0).Rows(0)(0))
+    End Function
+End Class
