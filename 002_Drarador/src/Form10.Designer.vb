@@ -226,7 +226,7 @@ Partial Class Form10
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 4
-        Me.Label15.Text = ""
+        Me.Label15.Text = "نهاية الإقرار الثاني"
         '
         'DateTimePicker5
         '
@@ -400,7 +400,7 @@ Partial Class Form10
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 25
-        Me.Label19.Text = ""
+        Me.Label19.Text = "حساب ضريبة خصم المنبع"
         '
         'Label21
         '
@@ -431,7 +431,7 @@ Partial Class Form10
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 29
-        Me.Label22.Text = ""
+        Me.Label22.Text = "نسبة ضريبة خصم المنبع %"
         '
         'ListBox3
         '
@@ -469,7 +469,7 @@ Partial Class Form10
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 34
-        Me.Label24.Text = ""
+        Me.Label24.Text = "اسم ضريبة خصم المنبع"
         '
         'TextBox17
         '
@@ -484,7 +484,7 @@ Partial Class Form10
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 36
-        Me.Label26.Text = ""
+        Me.Label26.Text = "حساب بضاعة آخر المدة للمواد"
         '
         'Label27
         '
@@ -554,7 +554,7 @@ Partial Class Form10
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 45
-        Me.Label31.Text = ""
+        Me.Label31.Text = "أول رقم لسندات القيد"
         '
         'TextBox18
         '
@@ -569,7 +569,7 @@ Partial Class Form10
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 47
-        Me.Label29.Text = ""
+        Me.Label29.Text = "أول رقم لفواتير المشتريات"
         '
         'Label34
         '
@@ -577,7 +577,7 @@ Partial Class Form10
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 48
-        Me.Label34.Text = ""
+        Me.Label34.Text = "أول رقم لسندات الدفع"
         '
         'TextBox21
         '

@@ -265,7 +265,7 @@ Partial Class Form117
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 2
-        Me.Label10.Text = ""
+        Me.Label10.Text = "حساب الرسوم"
         '
         'ComboBox1
         '
@@ -287,7 +287,7 @@ Partial Class Form117
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 5
-        Me.Label2.Text = ""
+        Me.Label2.Text = "حساب الأتعاب"
         '
         'ComboBox2
         '
@@ -302,7 +302,7 @@ Partial Class Form117
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 7
-        Me.Label1.Text = ""
+        Me.Label1.Text = "حساب التأمين"
         '
         'Label3
         '
@@ -483,7 +483,7 @@ Partial Class Form117
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 31
-        Me.Label16.Text = ""
+        Me.Label16.Text = "الرسوم"
         '
         'TextBox8
         '
@@ -498,7 +498,7 @@ Partial Class Form117
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 33
-        Me.Label17.Text = ""
+        Me.Label17.Text = "التأمين"
         '
         'TextBox9
         '
@@ -513,7 +513,7 @@ Partial Class Form117
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 35
-        Me.Label18.Text = ""
+        Me.Label18.Text = "الأتعاب"
         '
         'TextBox10
         '
@@ -590,7 +590,7 @@ Partial Class Form117
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 42
-        Me.Label23.Text = ""
+        Me.Label23.Text = "التاريخ"
         '
         'ComboBox9
         '

@@ -631,7 +631,7 @@ Partial Class Form184
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 52
-        Me.Label18.Text = ""
+        Me.Label18.Text = "ارتفاع البيان"
         '
         'Label19
         '
@@ -908,7 +908,7 @@ Partial Class Form184
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 78
-        Me.Label6.Text = ""
+        Me.Label6.Text = "اسم البطاقة"
         '
         'TextBox2
         '
@@ -944,7 +944,7 @@ Partial Class Form184
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 83
-        Me.Label8.Text = ""
+        Me.Label8.Text = "ارتفاع التاريخ"
         '
         'Label9
         '
@@ -1192,7 +1192,7 @@ Partial Class Form184
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 115
-        Me.Label27.Text = ""
+        Me.Label27.Text = "ارتفاع حقل إضافي 1"
         '
         'Button44
         '
@@ -1300,7 +1300,7 @@ Partial Class Form184
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 129
-        Me.Label30.Text = ""
+        Me.Label30.Text = "ارتفاع حقل إضافي 2"
         '
         'Button51
         '
@@ -1408,7 +1408,7 @@ Partial Class Form184
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 143
-        Me.Label33.Text = ""
+        Me.Label33.Text = "ارتفاع حقل إضافي 3"
         '
         'Button58
         '
@@ -1516,7 +1516,7 @@ Partial Class Form184
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 157
-        Me.Label36.Text = ""
+        Me.Label36.Text = "ارتفاع ملاحظة الصرف"
         '
         'TextBox41
         '
@@ -1531,7 +1531,7 @@ Partial Class Form184
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 159
-        Me.Label37.Text = ""
+        Me.Label37.Text = "عرض الورقة"
         '
         'TextBox42
         '

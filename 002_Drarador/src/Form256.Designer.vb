@@ -219,7 +219,7 @@ Partial Class Form256
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 0
-        Me.Label2.Text = ""
+        Me.Label2.Text = "التاريخ"
         '
         'DateTimePicker1
         '
@@ -517,7 +517,7 @@ Partial Class Form256
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 16
-        Me.Label3.Text = ""
+        Me.Label3.Text = "المستودع"
         '
         'TextBox2
         '
@@ -532,7 +532,7 @@ Partial Class Form256
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 18
-        Me.Label4.Text = ""
+        Me.Label4.Text = "البيان"
         '
         'Label5
         '
@@ -626,7 +626,7 @@ Partial Class Form256
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 26
-        Me.Label24.Text = ""
+        Me.Label24.Text = "رقم المستند"
         '
         'Label90
         '
@@ -634,7 +634,7 @@ Partial Class Form256
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 27
-        Me.Label90.Text = ""
+        Me.Label90.Text = "مركز الكلفة"
         '
         'ComboBox19
         '

@@ -67,6 +67,57 @@ Public Class CaptionsTests
         Assert.True(named.Count = 0, "texts that are the control's name: " & String.Join(", ", named))
     End Sub
 
+    ' Labels that stand beside an input box with nothing in the code to name it: the box saves a column that only the
+    ' options load and save (Form10 TextBox20 bas783, TextBox22 bas789) or that no other screen names (Form209
+    ' TextBox7, TextBox9, TextBox12, DomainUpDown2: taa23, taa25, taa17, taa05; Form256 TextBox1, TextBox4: taa03,
+    ' taa06; Form117 the transaction's details TextBox1-TextBox7, TextBox11, ComboBox5-ComboBox8: taa04-taa15, taa20),
+    ' a box no code reads (Form256 TextBox7, TextBox9), the box has its label on its other side (Form10 Label33,
+    ' Form209 Label5, Label27, Form256 Label28), or the code writes a value in it (Form209 Label15, Form256 Label7,
+    ' Label27, Form117 Label29, Label31, Label35).
+    Private Shared ReadOnly UnknownCaptions As String() = {
+        "Form10.Label32", "Form10.Label33", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
+        "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1", "Form256.Label6",
+        "Form256.Label7", "Form256.Label23", "Form256.Label27", "Form256.Label28", "Form256.Label29", "Form256.Label30",
+        "Form117.Label4", "Form117.Label5", "Form117.Label6", "Form117.Label7", "Form117.Label8", "Form117.Label9",
+        "Form117.Label11", "Form117.Label12", "Form117.Label13", "Form117.Label14", "Form117.Label15", "Form117.Label20",
+        "Form117.Label29", "Form117.Label31", "Form117.Label35"}
+
+    ' Issue 39: the file options, the cheque layout card, the maintenance contract card, the payment order and the
+    ' service transaction name each input box by a label beside it: no visible label right beside a text, list, date
+    ' or number box is empty.
+    <Fact>
+    Public Sub EveryInputBoxHasItsCaption()
+        program.MainForm()
+        Dim empty As New List(Of String)
+        Using boxes As New MessageBoxes, dialogs As New ModalCloser
+            For Each t In {GetType(Form10), GetType(Form184), GetType(Form209), GetType(Form256), GetType(Form117)}
+                Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim f = CType(Activator.CreateInstance(t), Form)
+                dialogs.Screen = f
+                f.Show()
+                Application.DoEvents()
+                For Each l In All(f).OfType(Of Label)().Where(Function(x) x.Visible AndAlso x.Text = "")
+                    If l.Parent.Controls.Cast(Of Control)().Any(Function(c) c.Visible AndAlso
+                            (TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox OrElse TypeOf c Is DateTimePicker OrElse TypeOf c Is UpDownBase) AndAlso
+                            Math.Abs((c.Top + c.Height / 2) - (l.Top + l.Height / 2)) < 12 AndAlso
+                            Math.Max(c.Left - l.Right, l.Left - c.Right) <= 10) Then empty.Add(t.Name & "." & l.Name)
+                Next
+                ProgramFixture.CloseOpened(before)
+            Next
+        End Using
+        empty = empty.Except(UnknownCaptions).ToList()
+        Assert.True(empty.Count = 0, "empty labels beside input boxes: " & String.Join(", ", empty))
+    End Sub
+
+    Private Shared Iterator Function All(c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each grandchild In All(child)
+                Yield grandchild
+            Next
+        Next
+    End Function
+
     ''' <summary>Closes the dialogs that a screen opens modally while it loads (as the screens test does).</summary>
     Private Class ModalCloser
         Implements IDisposable
