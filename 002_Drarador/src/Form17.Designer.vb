@@ -268,21 +268,21 @@ Partial Class Form17
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Location = New System.Drawing.Point(406, 442)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(312, 74)
+        Me.GroupBox1.Size = New System.Drawing.Size(220, 74)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.Text = ""
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(8, 20)
+        Me.RadioButton1.Location = New System.Drawing.Point(164, 20)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton1.Size = New System.Drawing.Size(48, 20)
         Me.RadioButton1.TabIndex = 0
         Me.RadioButton1.Text = ""
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(154, 20)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 20)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 1
@@ -298,7 +298,7 @@ Partial Class Form17
         '
         Me.Label5.Location = New System.Drawing.Point(164, 46)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(120, 20)
+        Me.Label5.Size = New System.Drawing.Size(48, 20)
         Me.Label5.TabIndex = 3
         Me.Label5.Text = "عرض"
         '
