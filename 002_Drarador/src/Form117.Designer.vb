@@ -483,7 +483,7 @@ Partial Class Form117
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 31
-        Me.Label16.Text = "الرسوم"
+        Me.Label16.Text = ""
         '
         'TextBox8
         '
@@ -498,7 +498,7 @@ Partial Class Form117
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 33
-        Me.Label17.Text = "التأمين"
+        Me.Label17.Text = "الرسوم"
         '
         'TextBox9
         '
@@ -513,7 +513,7 @@ Partial Class Form117
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 35
-        Me.Label18.Text = "الأتعاب"
+        Me.Label18.Text = ""
         '
         'TextBox10
         '
@@ -528,7 +528,7 @@ Partial Class Form117
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 37
-        Me.Label20.Text = ""
+        Me.Label20.Text = "الأتعاب"
         '
         'TextBox11
         '

@@ -184,7 +184,7 @@ Partial Class Form213
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 6
-        Me.Label23.Text = ""
+        Me.Label23.Text = "تاريخ التقرير"
         '
         'DateTimePicker1
         '
@@ -326,7 +326,7 @@ Partial Class Form213
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 18
-        Me.Label28.Text = ""
+        Me.Label28.Text = "مكان الصيانة"
         '
         'Label51
         '
@@ -366,7 +366,7 @@ Partial Class Form213
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 23
-        Me.Label54.Text = ""
+        Me.Label54.Text = "حالة التقرير"
         '
         'Label55
         '
@@ -374,7 +374,7 @@ Partial Class Form213
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 24
-        Me.Label55.Text = ""
+        Me.Label55.Text = "نوع الصيانة"
         '
         'ComboBox6
         '
@@ -626,7 +626,7 @@ Partial Class Form213
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 36
-        Me.Label6.Text = ""
+        Me.Label6.Text = "نص الرسالة"
         '
         'TextBox1
         '
