@@ -457,16 +457,16 @@ Partial Class Form101
         '
         'GroupBox10
         '
-        Me.GroupBox10.Location = New System.Drawing.Point(626, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 158)
         Me.GroupBox10.TabIndex = 21
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(8, 236)
+        Me.Label72.Location = New System.Drawing.Point(8, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 22
@@ -474,7 +474,7 @@ Partial Class Form101
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(134, 236)
+        Me.Label68.Location = New System.Drawing.Point(260, 46)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 23
@@ -482,7 +482,7 @@ Partial Class Form101
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(260, 236)
+        Me.Label69.Location = New System.Drawing.Point(8, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 24
@@ -490,7 +490,7 @@ Partial Class Form101
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(386, 236)
+        Me.Label70.Location = New System.Drawing.Point(134, 72)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 25
@@ -498,7 +498,7 @@ Partial Class Form101
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(512, 236)
+        Me.Label71.Location = New System.Drawing.Point(260, 72)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 26
@@ -506,7 +506,7 @@ Partial Class Form101
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(638, 236)
+        Me.Label66.Location = New System.Drawing.Point(8, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 27
@@ -514,7 +514,7 @@ Partial Class Form101
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(764, 236)
+        Me.Label67.Location = New System.Drawing.Point(134, 46)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 28
@@ -522,7 +522,7 @@ Partial Class Form101
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(8, 262)
+        Me.Label65.Location = New System.Drawing.Point(260, 20)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 29
@@ -530,7 +530,7 @@ Partial Class Form101
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(134, 262)
+        Me.Label64.Location = New System.Drawing.Point(134, 20)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 30
@@ -538,7 +538,7 @@ Partial Class Form101
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(260, 262)
+        Me.Label63.Location = New System.Drawing.Point(8, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 31
@@ -546,7 +546,7 @@ Partial Class Form101
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(386, 262)
+        Me.Label73.Location = New System.Drawing.Point(134, 98)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 32
@@ -554,7 +554,7 @@ Partial Class Form101
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(512, 262)
+        Me.Label74.Location = New System.Drawing.Point(260, 98)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 33
@@ -569,7 +569,7 @@ Partial Class Form101
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(844, 262)
+        Me.Button1.Location = New System.Drawing.Point(8, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 35
@@ -577,7 +577,7 @@ Partial Class Form101
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(8, 363)
+        Me.Button2.Location = New System.Drawing.Point(114, 124)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 36
@@ -1661,21 +1661,21 @@ Partial Class Form101
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.ListBox8)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label64)
-        Me.Controls.Add(Me.Label63)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label64)
+        Me.GroupBox10.Controls.Add(Me.Label63)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox9)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)

@@ -1236,14 +1236,14 @@ Partial Class Form14
         '
         Me.GroupBox10.Location = New System.Drawing.Point(130, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 158)
         Me.GroupBox10.TabIndex = 112
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(8, 853)
+        Me.Label72.Location = New System.Drawing.Point(8, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 113
@@ -1251,7 +1251,7 @@ Partial Class Form14
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(134, 853)
+        Me.Label68.Location = New System.Drawing.Point(260, 46)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 114
@@ -1259,7 +1259,7 @@ Partial Class Form14
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(260, 853)
+        Me.Label69.Location = New System.Drawing.Point(8, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 115
@@ -1267,7 +1267,7 @@ Partial Class Form14
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(386, 853)
+        Me.Label70.Location = New System.Drawing.Point(134, 72)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 116
@@ -1275,7 +1275,7 @@ Partial Class Form14
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(512, 853)
+        Me.Label71.Location = New System.Drawing.Point(260, 72)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 117
@@ -1283,7 +1283,7 @@ Partial Class Form14
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(638, 853)
+        Me.Label66.Location = New System.Drawing.Point(8, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 118
@@ -1291,7 +1291,7 @@ Partial Class Form14
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(764, 853)
+        Me.Label67.Location = New System.Drawing.Point(134, 46)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 119
@@ -1299,7 +1299,7 @@ Partial Class Form14
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(8, 879)
+        Me.Label65.Location = New System.Drawing.Point(260, 20)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 120
@@ -1307,7 +1307,7 @@ Partial Class Form14
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(134, 879)
+        Me.Label64.Location = New System.Drawing.Point(134, 20)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 121
@@ -1315,7 +1315,7 @@ Partial Class Form14
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(260, 879)
+        Me.Label63.Location = New System.Drawing.Point(8, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 122
@@ -1323,7 +1323,7 @@ Partial Class Form14
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(386, 879)
+        Me.Label73.Location = New System.Drawing.Point(134, 98)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 123
@@ -1331,7 +1331,7 @@ Partial Class Form14
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(512, 879)
+        Me.Label74.Location = New System.Drawing.Point(260, 98)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 124
@@ -1339,7 +1339,7 @@ Partial Class Form14
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(638, 879)
+        Me.Button1.Location = New System.Drawing.Point(8, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 125
@@ -1347,7 +1347,7 @@ Partial Class Form14
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(744, 879)
+        Me.Button2.Location = New System.Drawing.Point(114, 124)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 126
@@ -1604,20 +1604,20 @@ Partial Class Form14
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.ListBox8)
         Me.Controls.Add(Me.ListBox9)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label64)
-        Me.Controls.Add(Me.Label63)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label64)
+        Me.GroupBox10.Controls.Add(Me.Label63)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
         Me.GroupBox7.Controls.Add(Me.Button6)

@@ -1478,7 +1478,7 @@ Partial Class Form6
         Me.GroupBox10.Controls.Add(Me.Label63)
         Me.GroupBox10.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 190)
         Me.GroupBox10.TabIndex = 138
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
@@ -1493,7 +1493,7 @@ Partial Class Form6
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(798, 922)
+        Me.Label72.Location = New System.Drawing.Point(260, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 139
@@ -1501,7 +1501,7 @@ Partial Class Form6
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(8, 1023)
+        Me.Label68.Location = New System.Drawing.Point(134, 72)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 140
@@ -1509,7 +1509,7 @@ Partial Class Form6
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(134, 1023)
+        Me.Label69.Location = New System.Drawing.Point(260, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 141
@@ -1517,7 +1517,7 @@ Partial Class Form6
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(260, 1023)
+        Me.Label70.Location = New System.Drawing.Point(8, 98)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 142
@@ -1525,7 +1525,7 @@ Partial Class Form6
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(386, 1023)
+        Me.Label71.Location = New System.Drawing.Point(134, 98)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 143
@@ -1533,7 +1533,7 @@ Partial Class Form6
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(512, 1023)
+        Me.Label66.Location = New System.Drawing.Point(260, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 144
@@ -1541,7 +1541,7 @@ Partial Class Form6
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(638, 1023)
+        Me.Label67.Location = New System.Drawing.Point(8, 72)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 145
@@ -1549,7 +1549,7 @@ Partial Class Form6
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(764, 1023)
+        Me.Label65.Location = New System.Drawing.Point(134, 46)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 146
@@ -1557,7 +1557,7 @@ Partial Class Form6
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(8, 1049)
+        Me.Label64.Location = New System.Drawing.Point(8, 46)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 147
@@ -1565,7 +1565,7 @@ Partial Class Form6
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(134, 1049)
+        Me.Label73.Location = New System.Drawing.Point(8, 124)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 148
@@ -1573,7 +1573,7 @@ Partial Class Form6
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(260, 1049)
+        Me.Label74.Location = New System.Drawing.Point(134, 124)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 149
@@ -1588,7 +1588,7 @@ Partial Class Form6
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(592, 1049)
+        Me.Button1.Location = New System.Drawing.Point(260, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 151
@@ -1596,7 +1596,7 @@ Partial Class Form6
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(698, 1049)
+        Me.Button2.Location = New System.Drawing.Point(8, 156)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 152
@@ -1792,20 +1792,20 @@ Partial Class Form6
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label64)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label64)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox8)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)

@@ -633,7 +633,7 @@ Partial Class Form9
         Me.GroupBox10.Controls.Add(Me.Label63)
         Me.GroupBox10.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 158)
         Me.GroupBox10.TabIndex = 48
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
@@ -648,7 +648,7 @@ Partial Class Form9
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(214, 326)
+        Me.Label72.Location = New System.Drawing.Point(134, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 49
@@ -656,7 +656,7 @@ Partial Class Form9
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(340, 326)
+        Me.Label68.Location = New System.Drawing.Point(8, 72)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 50
@@ -664,7 +664,7 @@ Partial Class Form9
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(466, 326)
+        Me.Label69.Location = New System.Drawing.Point(134, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 51
@@ -672,7 +672,7 @@ Partial Class Form9
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(592, 326)
+        Me.Label70.Location = New System.Drawing.Point(260, 72)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 52
@@ -680,7 +680,7 @@ Partial Class Form9
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(718, 326)
+        Me.Label71.Location = New System.Drawing.Point(8, 98)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 53
@@ -688,7 +688,7 @@ Partial Class Form9
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(844, 326)
+        Me.Label66.Location = New System.Drawing.Point(134, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 54
@@ -696,7 +696,7 @@ Partial Class Form9
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(8, 427)
+        Me.Label67.Location = New System.Drawing.Point(260, 46)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 55
@@ -704,7 +704,7 @@ Partial Class Form9
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(134, 427)
+        Me.Label65.Location = New System.Drawing.Point(8, 46)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 56
@@ -712,7 +712,7 @@ Partial Class Form9
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(260, 427)
+        Me.Label73.Location = New System.Drawing.Point(260, 98)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 57
@@ -720,7 +720,7 @@ Partial Class Form9
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(386, 427)
+        Me.Label74.Location = New System.Drawing.Point(8, 124)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 58
@@ -735,7 +735,7 @@ Partial Class Form9
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(718, 427)
+        Me.Button1.Location = New System.Drawing.Point(134, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 60
@@ -743,7 +743,7 @@ Partial Class Form9
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(824, 427)
+        Me.Button2.Location = New System.Drawing.Point(240, 124)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 61
@@ -1644,19 +1644,19 @@ Partial Class Form9
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.ListBox8)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox9)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)

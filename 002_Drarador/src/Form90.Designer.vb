@@ -1483,14 +1483,14 @@ Partial Class Form90
         '
         Me.GroupBox10.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 158)
         Me.GroupBox10.TabIndex = 141
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(8, 1090)
+        Me.Label72.Location = New System.Drawing.Point(8, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 142
@@ -1498,7 +1498,7 @@ Partial Class Form90
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(134, 1090)
+        Me.Label68.Location = New System.Drawing.Point(260, 46)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 143
@@ -1506,7 +1506,7 @@ Partial Class Form90
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(260, 1090)
+        Me.Label69.Location = New System.Drawing.Point(8, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 144
@@ -1514,7 +1514,7 @@ Partial Class Form90
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(386, 1090)
+        Me.Label70.Location = New System.Drawing.Point(134, 72)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 145
@@ -1522,7 +1522,7 @@ Partial Class Form90
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(512, 1090)
+        Me.Label71.Location = New System.Drawing.Point(260, 72)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 146
@@ -1530,7 +1530,7 @@ Partial Class Form90
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(638, 1090)
+        Me.Label66.Location = New System.Drawing.Point(8, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 147
@@ -1538,7 +1538,7 @@ Partial Class Form90
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(764, 1090)
+        Me.Label67.Location = New System.Drawing.Point(134, 46)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 148
@@ -1546,7 +1546,7 @@ Partial Class Form90
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(8, 1116)
+        Me.Label65.Location = New System.Drawing.Point(260, 20)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 149
@@ -1554,7 +1554,7 @@ Partial Class Form90
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(134, 1116)
+        Me.Label64.Location = New System.Drawing.Point(134, 20)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 150
@@ -1562,7 +1562,7 @@ Partial Class Form90
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(260, 1116)
+        Me.Label63.Location = New System.Drawing.Point(8, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 151
@@ -1570,7 +1570,7 @@ Partial Class Form90
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(386, 1116)
+        Me.Label73.Location = New System.Drawing.Point(134, 98)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 152
@@ -1578,7 +1578,7 @@ Partial Class Form90
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(512, 1116)
+        Me.Label74.Location = New System.Drawing.Point(260, 98)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 153
@@ -1593,7 +1593,7 @@ Partial Class Form90
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(844, 1116)
+        Me.Button1.Location = New System.Drawing.Point(8, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 155
@@ -1601,7 +1601,7 @@ Partial Class Form90
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(8, 1217)
+        Me.Button2.Location = New System.Drawing.Point(114, 124)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 156
@@ -1865,21 +1865,21 @@ Partial Class Form90
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label64)
-        Me.Controls.Add(Me.Label63)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label64)
+        Me.GroupBox10.Controls.Add(Me.Label63)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox8)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
