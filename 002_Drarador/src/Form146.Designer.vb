@@ -353,7 +353,7 @@
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 6
-        Me.Label55.Text = ""
+        Me.Label55.Text = "مركز الكلفة"
         '
         'ComboBox1
         '
@@ -368,7 +368,7 @@
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 8
-        Me.Label3.Text = ""
+        Me.Label3.Text = "المستودع"
         '
         'TextBox3
         '
@@ -568,7 +568,7 @@
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 33
-        Me.Label23.Text = ""
+        Me.Label23.Text = "المستودع"
         '
         'ComboBox3
         '
@@ -583,7 +583,7 @@
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 35
-        Me.Label27.Text = ""
+        Me.Label27.Text = "العملة"
         '
         'Label28
         '
@@ -638,7 +638,7 @@
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 42
-        Me.Label30.Text = ""
+        Me.Label30.Text = "رقم الفاتورة"
         '
         'Label32
         '

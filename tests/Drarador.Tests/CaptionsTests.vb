@@ -71,10 +71,11 @@ Public Class CaptionsTests
     ' options load and save (Form10 TextBox20 bas783, TextBox22 bas789) or that no other screen names (Form209 TextBox7,
     ' TextBox9, TextBox12, DomainUpDown2: taa23, taa25, taa17, taa05; Form256 TextBox1, TextBox4: taa03, taa06; Form117
     ' the transaction's details TextBox1-TextBox7, TextBox11, ComboBox5-ComboBox8: taa04-taa15, taa20; Form213 TextBox4,
-    ' TextBox6: taa09, taa07), a box no code reads (Form256 TextBox7, TextBox9), the box has its label on its other side
-    ' (Form10 Label33, Form209 Label5, Label27, Form256 Label28, Form117 Label16, Label18), or the code writes a value
-    ' in it (Form209 Label15, Form256 Label7, Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35,
-    ' Label52, Label56, Label62, Form165 Label30).
+    ' TextBox6: taa09, taa07; Form146 the two dates, TextBox3, TextBox4), a box no code reads (Form256 TextBox7,
+    ' TextBox9), the box has its label on its other side (Form10 Label33, Form209 Label5, Label27, Form256 Label28,
+    ' Form117 Label16, Label18, Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
+    ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
+    ' Form146 Label24, Label38, Label216).
     Private Shared ReadOnly UnknownCaptions As String() = {
         "Form10.Label32", "Form10.Label33", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
         "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1",
@@ -83,26 +84,28 @@ Public Class CaptionsTests
         "Form117.Label8", "Form117.Label9", "Form117.Label11", "Form117.Label12", "Form117.Label13",
         "Form117.Label14", "Form117.Label15", "Form117.Label16", "Form117.Label18", "Form117.Label29",
         "Form117.Label31", "Form117.Label35", "Form213.Label22", "Form213.Label24", "Form213.Label29",
-        "Form213.Label35", "Form213.Label52", "Form213.Label56", "Form213.Label62", "Form165.Label30"}
+        "Form213.Label35", "Form213.Label52", "Form213.Label56", "Form213.Label62", "Form165.Label30",
+        "Form146.Label2", "Form146.Label4", "Form146.Label15", "Form146.Label16", "Form146.Label24",
+        "Form146.Label32", "Form146.Label38", "Form146.Label216"}
 
     ' Issue 39: the file options, the cheque layout card, the maintenance contract card and report, the payment order,
-    ' the service transaction and the total sales journal name each input box by a label beside it: no visible label
-    ' right beside a text, list, date or number box is empty.
+    ' the service transaction, the total sales journal and the manufacturing order name each input box by a label
+    ' beside it: no visible label right beside a text, list, date or number box is empty.
     <Fact>
     Public Sub EveryInputBoxHasItsCaption()
         program.MainForm()
         Dim empty As New List(Of String)
         Using boxes As New MessageBoxes, dialogs As New ModalCloser
             For Each t In {GetType(Form10), GetType(Form184), GetType(Form209), GetType(Form256), GetType(Form117),
-                           GetType(Form213), GetType(Form165)}
+                           GetType(Form213), GetType(Form165), GetType(Form146)}
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(t), Form)
                 dialogs.Screen = f
                 f.Show()
                 Application.DoEvents()
                 For Each l In All(f).OfType(Of Label)().Where(Function(x) x.Visible AndAlso x.Text = "")
-                    If l.Parent.Controls.Cast(Of Control)().Any(Function(c) c.Visible AndAlso
-                            (TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox OrElse TypeOf c Is DateTimePicker OrElse TypeOf c Is UpDownBase) AndAlso
+                    If l.Parent.Controls.Cast(Of Control)().Any(Function(c) c.Visible AndAlso (TypeOf c Is TextBoxBase OrElse
+                            TypeOf c Is ComboBox OrElse TypeOf c Is DateTimePicker OrElse TypeOf c Is UpDownBase) AndAlso
                             Math.Abs((c.Top + c.Height / 2) - (l.Top + l.Height / 2)) < 12 AndAlso
                             Math.Max(c.Left - l.Right, l.Left - c.Right) <= 10) Then empty.Add(t.Name & "." & l.Name)
                 Next
