@@ -254,7 +254,7 @@ Partial Class Form6
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(8, 33)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 0
@@ -262,7 +262,7 @@ Partial Class Form6
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(114, 33)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 1
@@ -326,7 +326,7 @@ Partial Class Form6
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(8, 65)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 9
@@ -334,7 +334,7 @@ Partial Class Form6
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(114, 65)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 10
@@ -681,7 +681,7 @@ Partial Class Form6
         Me.GroupBox1.Controls.Add(Me.Label28)
         Me.GroupBox1.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 53
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -696,7 +696,7 @@ Partial Class Form6
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(764, 453)
+        Me.Label30.Location = New System.Drawing.Point(134, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 54
@@ -704,7 +704,7 @@ Partial Class Form6
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(8, 479)
+        Me.Label29.Location = New System.Drawing.Point(8, 46)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 55
@@ -1242,7 +1242,7 @@ Partial Class Form6
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(134, 729)
+        Me.Label40.Location = New System.Drawing.Point(260, 46)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 110
@@ -1318,14 +1318,14 @@ Partial Class Form6
         '
         Me.GroupBox6.Location = New System.Drawing.Point(570, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 118
         Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(134, 795)
+        Me.Label52.Location = New System.Drawing.Point(8, 46)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 119
@@ -1333,7 +1333,7 @@ Partial Class Form6
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(260, 795)
+        Me.Label53.Location = New System.Drawing.Point(134, 46)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 120
@@ -1341,15 +1341,15 @@ Partial Class Form6
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(386, 795)
+        Me.Label54.Location = New System.Drawing.Point(8, 20)
         Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(120, 20)
+        Me.Label54.Size = New System.Drawing.Size(372, 20)
         Me.Label54.TabIndex = 121
         Me.Label54.Text = ""
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(512, 795)
+        Me.Label55.Location = New System.Drawing.Point(260, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 122
@@ -1357,16 +1357,16 @@ Partial Class Form6
         '
         'GroupBox7
         '
-        Me.GroupBox7.Location = New System.Drawing.Point(776, 33)
+        Me.GroupBox7.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 123
         Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(638, 795)
+        Me.Label56.Location = New System.Drawing.Point(134, 46)
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New System.Drawing.Size(120, 20)
         Me.Label56.TabIndex = 124
@@ -1374,7 +1374,7 @@ Partial Class Form6
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(764, 795)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 125
@@ -1382,15 +1382,15 @@ Partial Class Form6
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(8, 821)
+        Me.Label58.Location = New System.Drawing.Point(8, 20)
         Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(120, 20)
+        Me.Label58.Size = New System.Drawing.Size(372, 20)
         Me.Label58.TabIndex = 126
         Me.Label58.Text = ""
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(134, 821)
+        Me.Label59.Location = New System.Drawing.Point(8, 72)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 127
@@ -1398,7 +1398,7 @@ Partial Class Form6
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(260, 821)
+        Me.Label44.Location = New System.Drawing.Point(8, 46)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 128
@@ -1478,7 +1478,7 @@ Partial Class Form6
         Me.GroupBox10.Controls.Add(Me.Label63)
         Me.GroupBox10.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 190)
         Me.GroupBox10.TabIndex = 138
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
@@ -1493,7 +1493,7 @@ Partial Class Form6
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(798, 922)
+        Me.Label72.Location = New System.Drawing.Point(260, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 139
@@ -1501,7 +1501,7 @@ Partial Class Form6
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(8, 1023)
+        Me.Label68.Location = New System.Drawing.Point(134, 72)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 140
@@ -1509,7 +1509,7 @@ Partial Class Form6
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(134, 1023)
+        Me.Label69.Location = New System.Drawing.Point(260, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 141
@@ -1517,7 +1517,7 @@ Partial Class Form6
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(260, 1023)
+        Me.Label70.Location = New System.Drawing.Point(8, 98)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 142
@@ -1525,7 +1525,7 @@ Partial Class Form6
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(386, 1023)
+        Me.Label71.Location = New System.Drawing.Point(134, 98)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 143
@@ -1533,7 +1533,7 @@ Partial Class Form6
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(512, 1023)
+        Me.Label66.Location = New System.Drawing.Point(260, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 144
@@ -1541,7 +1541,7 @@ Partial Class Form6
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(638, 1023)
+        Me.Label67.Location = New System.Drawing.Point(8, 72)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 145
@@ -1549,7 +1549,7 @@ Partial Class Form6
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(764, 1023)
+        Me.Label65.Location = New System.Drawing.Point(134, 46)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 146
@@ -1557,7 +1557,7 @@ Partial Class Form6
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(8, 1049)
+        Me.Label64.Location = New System.Drawing.Point(8, 46)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 147
@@ -1565,7 +1565,7 @@ Partial Class Form6
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(134, 1049)
+        Me.Label73.Location = New System.Drawing.Point(8, 124)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 148
@@ -1573,7 +1573,7 @@ Partial Class Form6
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(260, 1049)
+        Me.Label74.Location = New System.Drawing.Point(134, 124)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 149
@@ -1588,7 +1588,7 @@ Partial Class Form6
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(592, 1049)
+        Me.Button1.Location = New System.Drawing.Point(260, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 151
@@ -1596,7 +1596,7 @@ Partial Class Form6
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(698, 1049)
+        Me.Button2.Location = New System.Drawing.Point(8, 156)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 152
@@ -1620,7 +1620,7 @@ Partial Class Form6
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(114, 1150)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 155
@@ -1628,7 +1628,7 @@ Partial Class Form6
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(220, 1150)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 156
@@ -1636,7 +1636,7 @@ Partial Class Form6
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(326, 1150)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 157
@@ -1667,8 +1667,8 @@ Partial Class Form6
         Me.Controls.Add(Me.GroupBox7)
         Me.Controls.Add(Me.GroupBox8)
         Me.Controls.Add(Me.GroupBox10)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
         Me.Controls.Add(Me.Button12)
@@ -1676,8 +1676,8 @@ Partial Class Form6
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label75)
         Me.Controls.Add(Me.Label77)
@@ -1717,8 +1717,8 @@ Partial Class Form6
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label22)
         Me.Controls.Add(Me.Label20)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox1.Controls.Add(Me.Label30)
+        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.Label35)
@@ -1768,22 +1768,22 @@ Partial Class Form6
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
+        Me.GroupBox1.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label49)
         Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
-        Me.Controls.Add(Me.Label59)
-        Me.Controls.Add(Me.Label44)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox6.Controls.Add(Me.Label54)
+        Me.GroupBox6.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
+        Me.GroupBox7.Controls.Add(Me.Label59)
+        Me.GroupBox7.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.Label48)
@@ -1792,25 +1792,25 @@ Partial Class Form6
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label64)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label64)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox8)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "Form6"

@@ -302,7 +302,7 @@ Partial Class Form90
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(644, 33)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 6
@@ -310,7 +310,7 @@ Partial Class Form90
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(750, 33)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 7
@@ -974,9 +974,9 @@ Partial Class Form90
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Label28)
-        Me.GroupBox1.Location = New System.Drawing.Point(748, 33)
+        Me.GroupBox1.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox1.TabIndex = 90
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -991,7 +991,7 @@ Partial Class Form90
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(260, 643)
+        Me.Label30.Location = New System.Drawing.Point(260, 46)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 91
@@ -999,7 +999,7 @@ Partial Class Form90
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(386, 643)
+        Me.Label29.Location = New System.Drawing.Point(134, 46)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 92
@@ -1216,7 +1216,7 @@ Partial Class Form90
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(638, 770)
+        Me.Label1.Location = New System.Drawing.Point(8, 46)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 109
@@ -1322,16 +1322,16 @@ Partial Class Form90
         '
         'GroupBox6
         '
-        Me.GroupBox6.Location = New System.Drawing.Point(620, 33)
+        Me.GroupBox6.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 106)
         Me.GroupBox6.TabIndex = 121
         Me.GroupBox6.Text = "تأكيد الإضافة"
         Me.GroupBox6.Visible = False
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(260, 862)
+        Me.Label2.Location = New System.Drawing.Point(8, 46)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 122
@@ -1339,7 +1339,7 @@ Partial Class Form90
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(386, 862)
+        Me.Label51.Location = New System.Drawing.Point(134, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 123
@@ -1347,15 +1347,15 @@ Partial Class Form90
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(512, 862)
+        Me.Label52.Location = New System.Drawing.Point(8, 20)
         Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(120, 20)
+        Me.Label52.Size = New System.Drawing.Size(372, 20)
         Me.Label52.TabIndex = 124
         Me.Label52.Text = ""
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(638, 862)
+        Me.Label53.Location = New System.Drawing.Point(260, 46)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 125
@@ -1365,14 +1365,14 @@ Partial Class Form90
         '
         Me.GroupBox7.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 138)
         Me.GroupBox7.TabIndex = 126
         Me.GroupBox7.Text = "تأكيد التعديل"
         Me.GroupBox7.Visible = False
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(764, 862)
+        Me.Label54.Location = New System.Drawing.Point(8, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 127
@@ -1380,7 +1380,7 @@ Partial Class Form90
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(8, 888)
+        Me.Label55.Location = New System.Drawing.Point(134, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 128
@@ -1388,15 +1388,15 @@ Partial Class Form90
         '
         'Label56
         '
-        Me.Label56.Location = New System.Drawing.Point(134, 888)
+        Me.Label56.Location = New System.Drawing.Point(8, 20)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.Size = New System.Drawing.Size(372, 20)
         Me.Label56.TabIndex = 129
         Me.Label56.Text = ""
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(260, 888)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 130
@@ -1404,7 +1404,7 @@ Partial Class Form90
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(386, 888)
+        Me.Label58.Location = New System.Drawing.Point(8, 72)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 131
@@ -1483,14 +1483,14 @@ Partial Class Form90
         '
         Me.GroupBox10.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 158)
         Me.GroupBox10.TabIndex = 141
         Me.GroupBox10.Text = "تجاوز الاعتماد"
         Me.GroupBox10.Visible = False
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(8, 1090)
+        Me.Label72.Location = New System.Drawing.Point(8, 98)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 142
@@ -1498,7 +1498,7 @@ Partial Class Form90
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(134, 1090)
+        Me.Label68.Location = New System.Drawing.Point(260, 46)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 143
@@ -1506,7 +1506,7 @@ Partial Class Form90
         '
         'Label69
         '
-        Me.Label69.Location = New System.Drawing.Point(260, 1090)
+        Me.Label69.Location = New System.Drawing.Point(8, 72)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(120, 20)
         Me.Label69.TabIndex = 144
@@ -1514,7 +1514,7 @@ Partial Class Form90
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(386, 1090)
+        Me.Label70.Location = New System.Drawing.Point(134, 72)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(120, 20)
         Me.Label70.TabIndex = 145
@@ -1522,7 +1522,7 @@ Partial Class Form90
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(512, 1090)
+        Me.Label71.Location = New System.Drawing.Point(260, 72)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 146
@@ -1530,7 +1530,7 @@ Partial Class Form90
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(638, 1090)
+        Me.Label66.Location = New System.Drawing.Point(8, 46)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 147
@@ -1538,7 +1538,7 @@ Partial Class Form90
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(764, 1090)
+        Me.Label67.Location = New System.Drawing.Point(134, 46)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 148
@@ -1546,7 +1546,7 @@ Partial Class Form90
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(8, 1116)
+        Me.Label65.Location = New System.Drawing.Point(260, 20)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 149
@@ -1554,7 +1554,7 @@ Partial Class Form90
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(134, 1116)
+        Me.Label64.Location = New System.Drawing.Point(134, 20)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 150
@@ -1562,7 +1562,7 @@ Partial Class Form90
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(260, 1116)
+        Me.Label63.Location = New System.Drawing.Point(8, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 151
@@ -1570,7 +1570,7 @@ Partial Class Form90
         '
         'Label73
         '
-        Me.Label73.Location = New System.Drawing.Point(386, 1116)
+        Me.Label73.Location = New System.Drawing.Point(134, 98)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(120, 20)
         Me.Label73.TabIndex = 152
@@ -1578,7 +1578,7 @@ Partial Class Form90
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(512, 1116)
+        Me.Label74.Location = New System.Drawing.Point(260, 98)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 153
@@ -1593,7 +1593,7 @@ Partial Class Form90
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(844, 1116)
+        Me.Button1.Location = New System.Drawing.Point(8, 124)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 155
@@ -1601,7 +1601,7 @@ Partial Class Form90
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(8, 1217)
+        Me.Button2.Location = New System.Drawing.Point(114, 124)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.TabIndex = 156
@@ -1625,7 +1625,7 @@ Partial Class Form90
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(326, 1217)
+        Me.Button5.Location = New System.Drawing.Point(134, 72)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 159
@@ -1633,7 +1633,7 @@ Partial Class Form90
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(432, 1217)
+        Me.Button6.Location = New System.Drawing.Point(240, 72)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 160
@@ -1641,7 +1641,7 @@ Partial Class Form90
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(538, 1217)
+        Me.Button7.Location = New System.Drawing.Point(8, 104)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 161
@@ -1649,7 +1649,7 @@ Partial Class Form90
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(644, 1217)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 162
@@ -1657,7 +1657,7 @@ Partial Class Form90
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(750, 1217)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 163
@@ -1742,8 +1742,8 @@ Partial Class Form90
         Me.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.Button15)
         Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button17)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
         Me.Controls.Add(Me.Label75)
@@ -1821,8 +1821,8 @@ Partial Class Form90
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox1.Controls.Add(Me.Label30)
+        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label36)
@@ -1837,7 +1837,7 @@ Partial Class Form90
         Me.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label39)
@@ -1848,15 +1848,15 @@ Partial Class Form90
         Me.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label50)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Label52)
-        Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Label58)
+        Me.GroupBox6.Controls.Add(Me.Label2)
+        Me.GroupBox6.Controls.Add(Me.Label51)
+        Me.GroupBox6.Controls.Add(Me.Label52)
+        Me.GroupBox6.Controls.Add(Me.Label53)
+        Me.GroupBox7.Controls.Add(Me.Label54)
+        Me.GroupBox7.Controls.Add(Me.Label55)
+        Me.GroupBox7.Controls.Add(Me.Label56)
+        Me.GroupBox7.Controls.Add(Me.Label57)
+        Me.GroupBox7.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.Label59)
@@ -1865,28 +1865,28 @@ Partial Class Form90
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
-        Me.Controls.Add(Me.Label72)
-        Me.Controls.Add(Me.Label68)
-        Me.Controls.Add(Me.Label69)
-        Me.Controls.Add(Me.Label70)
-        Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label66)
-        Me.Controls.Add(Me.Label67)
-        Me.Controls.Add(Me.Label65)
-        Me.Controls.Add(Me.Label64)
-        Me.Controls.Add(Me.Label63)
-        Me.Controls.Add(Me.Label73)
-        Me.Controls.Add(Me.Label74)
+        Me.GroupBox10.Controls.Add(Me.Label72)
+        Me.GroupBox10.Controls.Add(Me.Label68)
+        Me.GroupBox10.Controls.Add(Me.Label69)
+        Me.GroupBox10.Controls.Add(Me.Label70)
+        Me.GroupBox10.Controls.Add(Me.Label71)
+        Me.GroupBox10.Controls.Add(Me.Label66)
+        Me.GroupBox10.Controls.Add(Me.Label67)
+        Me.GroupBox10.Controls.Add(Me.Label65)
+        Me.GroupBox10.Controls.Add(Me.Label64)
+        Me.GroupBox10.Controls.Add(Me.Label63)
+        Me.GroupBox10.Controls.Add(Me.Label73)
+        Me.GroupBox10.Controls.Add(Me.Label74)
         Me.Controls.Add(Me.ListBox8)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
+        Me.GroupBox10.Controls.Add(Me.Button1)
+        Me.GroupBox10.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button9)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox6.Controls.Add(Me.Button8)
+        Me.GroupBox6.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.ComboBox6)
         Me.Controls.Add(Me.MenuStrip1)
