@@ -939,6 +939,9 @@ Partial Public Class Form1
             tahdith173() : tahdith174() : tahdith175() : tahdith176() : tahdith177() : tahdith178() : tahdith179() : tahdith180() : tahdith181()
             tahdith182() : tahdith183() : tahdith184() : tahdith185() : tahdith186() : tahdith187() : tahdith188() : tahdith189() : tahdith190() : tahdith191() : tahdith192() : tahdith193() : tahdith194() : tahdith195() : tahdith196() : tahdith197() : tahdith198()
             tahdith199() : tahdith200() : tahdith201() : tahdith202() : tahdith203() : tahdith204() : tahdith205() : tahdith206()
+            ' tahdith163 sets every user's uc171 to "1"; the first user takes insert_record_ug's "5" again, which the log-in
+            ' list (ComboBox10) reads and Form212 passes on to the users it adds.
+            update_record15("user_gaid", "uc171", "5")
             ' The settings no step gives, as Form72's save leaves them untouched: CheckBox48 off (bas16,
             ' no order numbers) and RadioButton115 "بدون" (bas548).
             update_record15("basics", "bas16", "0")

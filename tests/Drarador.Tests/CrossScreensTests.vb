@@ -1,0 +1,142 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+' Issue 33: faults that cross screens, on the company made through File > New database: the log-in list, the settings
+' a new company leaves empty, Module5's loop variable shared by Form241's edit, and the clean-ups of unset accounts.
+<Collection("program")>
+Public Class CrossScreensTests
+    Implements IDisposable
+    Private ReadOnly program As ProgramFixture
+    Private ReadOnly boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+    Private ReadOnly before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    ' Closes the screens the test opened and takes the user's saved settings again (the accounts linked by hand).
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ProgramFixture.CloseOpened(before.Concat(Application.OpenForms.OfType(Of Form1)()))
+        Using options As New Form72
+            options.Lod_vale1(user_name)
+        End Using
+        boxes.Dispose()
+    End Sub
+
+    ' 1. The log-in list (Form1's ComboBox10, users with uc171 "5") offers the new company's first user again after
+    ' the upgrade steps (tahdith163 gives every user "1").
+    <Fact>
+    Public Sub TheNewCompanysFirstUserIsListedAtLogIn()
+        Dim f = program.MainForm()
+        ProgramFixture.ClickMenu(f, "ButtonItem0101")
+        ProgramFixture.LogIn(f, ProgramFixture.User, ProgramFixture.Password)
+        Assert.Contains(ProgramFixture.User, f.ComboBox10.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+    End Sub
+
+    ' A purchase return (Form241) of two items saved on credit to a supplier and brought back by its number.
+    Private Function SavedReturn() As Form241
+        Dim f = Company()
+        Dim acc = Accounts(f, "3301:C33 مرتجع مشتريات:متاجرة:6", "3302:C33 مورد:ميزانية:7", "3305:C33 نقل:متاجرة:6", "3306:C33 الصندوق:ميزانية:6")
+        m_rebuy = acc(0) : m_tran_rb = acc(2) : repaybox = acc(3)
+        Dim r = CType(Opened("Form241", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0406")), Form241)
+        r.TextBox2.Text = acc(1)
+        Raise(r.TextBox2, "OnLeave", EventArgs.Empty)
+        r.ComboBox1.Text = "آجل"
+        For Each l In {"0|C33A|2", "1|C33B|1"}
+            Dim v = l.Split("|"c)
+            Edit(r.DataGridView1, "Column1", v(1), CInt(v(0)))
+            Edit(r.DataGridView1, "Column3", v(2), CInt(v(0)))
+        Next
+        r.ToolStripButton2.PerformClick()
+        r.ToolStripTextBox1.Text = CStr(Val(Rows("select * from bill4 order by serial").Last()("bnumber")))
+        Raise(r.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+        Return r
+    End Function
+
+    ' A store (as the items guide saves one) and the items C33A, C33B made in the items directory (Form231).
+    Private Function Company() As Form1
+        Dim f = program.MainForm()
+        If Rows("select * from stores1").Count = 0 Then Call New Form62().insert_record1("stores1", "1", "المستودع الرئيسي", "", "1", "Main store", "", "")
+        Dim acc = Accounts(f, "3300:C33 مشتريات:متاجرة:6")
+        For Each item In {"C33A|C33 قلم|5", "C33B|C33 مسطرة|3"}
+            Dim p = item.Split("|"c)
+            If Rows("select * from treetable1 where mnumber = @p0", p(0)).Count = 0 Then
+                Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                d.TabControl1.SelectedTab = d.TabPage3
+                Application.DoEvents()
+                d.ToolStripButton1.PerformClick()
+                d.TextBox19.Text = p(0) : d.TextBox18.Text = p(1) : d.TextBox6.Text = p(2) : d.ComboBox7.Text = acc(0)
+                d.ToolStripButton2.PerformClick()
+                d.Close()
+            End If
+        Next
+        Return f
+    End Function
+
+    ' Accounts "number:name:kind:radio" made in the chart of accounts (Form113) unless made; radio 7 gives a main
+    ' (customer or supplier) account, 8 a cash account. Their full names (acom).
+    Private Function Accounts(f As Form1, ParamArray made As String()) As String()
+        For Each a In made
+            Dim p = a.Split(":"c)
+            If Rows("select * from treetable where anumber = @p0", p(0)).Count = 0 Then
+                Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                t.ToolStripButton1.PerformClick()
+                t.TextBox1.Text = p(0) : t.TextBox2.Text = p(1) : t.ComboBox1.Text = p(2)
+                CType(t.Controls.Find("RadioButton" & p(3), True).Single(), RadioButton).Checked = True
+                t.ToolStripButton2.PerformClick()
+                t.Close()
+            End If
+        Next
+        Return made.Select(Function(a) CStr(Rows("select * from treetable where anumber = @p0", a.Split(":"c)(0)).Single()("acom"))).ToArray()
+    End Function
+
+    Private Shared Function Rows(sql As String, Optional value As String = "") As List(Of DataRow)
+        Dim da As New SqlDataAdapter(sql, CSUD)
+        da.SelectCommand.Parameters.AddWithValue("@p0", value)
+        Dim ds As New DataSet
+        da.Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    Private Shared Function Opened(screen As String, action As Action) As Form
+        Dim was = Application.OpenForms.Cast(Of Form)().ToList()
+        action()
+        Application.DoEvents()
+        Dim found = Application.OpenForms.Cast(Of Form)().Except(was).Where(Function(x) x.GetType().Name = screen).ToList()
+        Assert.True(found.Count = 1, screen & " did not open")
+        Return found(0)
+    End Function
+
+    ' Types the text into the cell of the grid's row, as a user does.
+    Private Shared Sub Edit(g As DataGridView, column As String, text As String, row As Integer)
+        g.CurrentCell = g.Rows(row).Cells(column)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Raise(c As Object, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Application.DoEvents()
+    End Sub
+
+    ' Cancels the print dialog the preview opens once its report is shown.
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
+End Class
