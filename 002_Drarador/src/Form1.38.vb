@@ -950,15 +950,18 @@ Partial Public Class Form1
             ' its untouched boxes: unchecked boxes "0" (CheckBox101's bas1, CheckBox9's bas10 and CheckBox8's bas138, which the transfer (Form66) reads, too), empty width boxes their
             ' "10"/"0"/"" fallback, the headings of TextBox135/134/131 and the fallbacks of TextBox46/47,
             ' RadioButton17 (bas13 "1"), RadioButton57 (bas336 "1"), RadioButton59 and RadioButton62
-            ' (bas338, bas348 "0").
-            For Each s In "bas1 bas10 bas14 bas17 bas138 bas18 bas19 bas20 bas51 bas52 bas257 bas259 bas260 bas261 bas264 bas265 bas270 bas271 bas272 bas273 bas280 bas281 bas282 bas283 bas284 bas285 bas286 bas287 bas288 bas289 bas290".Split(" "c) : update_record15("basics", s, "0") : Next
+            ' (bas338, bas348 "0"). Also the print options of Form115 and Form241 (CheckBox136's bas134, CheckBox115's bas66),
+            ' the quote's messages (CheckBox174's bas334), Form217's expiry (CheckBox243's bas614), the default price
+            ' (ComboBox18's bas3 "0", as smony and pmony) and Form80's column widths (TextBox240 ... TextBox228's fallbacks).
+            For Each s In "bas1 bas3 bas10 bas14 bas17 bas66 bas134 bas138 bas18 bas19 bas20 bas51 bas52 bas257 bas259 bas260 bas261 bas264 bas265 bas270 bas271 bas272 bas273 bas280 bas281 bas282 bas283 bas284 bas285 bas286 bas287 bas288 bas289 bas290".Split(" "c) : update_record15("basics", s, "0") : Next
             For Each s In "bas43 bas50 bas56 bas57 bas267 bas268 bas269 bas276 bas278".Split(" "c) : update_record15("basics", s, "10") : Next
             For Each s In "bas53 bas54 bas55 bas58 bas274 bas275 bas277 bas279".Split(" "c) : update_record15("basics", s, "") : Next
             update_record15("basics", "bas13", "1") : update_record15("basics", "bas59", "البيان") : update_record15("basics", "bas60", "القياس")
             update_record15("basics", "bas262", "البيـان") : update_record15("basics", "bas263", "القياس") : update_record15("basics", "bas266", "اللون")
-            For Each s In "bas337 bas338 bas339 bas340 bas341 bas342 bas343 bas344 bas345 bas346 bas347 bas348 bas356 bas357 bas358 bas359 bas360 bas361 bas362 bas363 bas364 bas365 bas366 bas367 bas368 bas369 bas370 bas371 bas372 bas373 bas374".Split(" "c) : update_record15("basics1", s, "0") : Next
+            For Each s In "bas337 bas338 bas339 bas340 bas341 bas342 bas343 bas344 bas345 bas346 bas347 bas348 bas356 bas357 bas358 bas359 bas360 bas361 bas362 bas363 bas364 bas365 bas366 bas367 bas368 bas369 bas370 bas371 bas372 bas373 bas374 bas334 bas614".Split(" "c) : update_record15("basics1", s, "0") : Next
             For Each s In "bas349 bas350 bas351 bas352 bas353 bas354".Split(" "c) : update_record15("basics1", s, "") : Next
             update_record15("basics1", "bas336", "1")
+            For Each s In "bas685:150 bas688:250 bas691:200 bas694:200 bas696:70 bas698:80 bas701:150 bas703:100 bas705:100 bas707:100".Split(" "c) : update_record15("basics2", s.Split(":"c)(0), s.Split(":"c)(1)) : Next
             tahdith_new = False
 
             Dim acc_new As String = TextBox20.Text.Trim.Split("@"c)(0)

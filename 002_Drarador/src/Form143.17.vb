@@ -80,7 +80,7 @@ Partial Public Class Form143
         Try
             Dim llpp As Decimal
             If RadioButton1.Checked = True Then
-                If bas37 = 1 Then
+                If bas37 = "1" Then
                     llpp = Val(Label22.Text) - Val(Label23.Text) - Val(TextBox17.Text) + Val(Label25.Text)
                 Else
                     llpp = Val(Label22.Text) - Val(Label23.Text) - Val(TextBox17.Text)
@@ -89,7 +89,7 @@ Partial Public Class Form143
 
             ElseIf RadioButton3.Checked = True Then
                 If Val(TextBox18.Text) > 0 Then
-                    If bas37 = 1 Then
+                    If bas37 = "1" Then
                         ' TextBox18 is a percent of Label33. Example: Label22 100, Label23 10,
                         ' Label33 200, TextBox18 10, TextBox17 50 gives 100 - 10 - 20 - 50 = 20.
                         llpp = Val(Label22.Text) - Val(Label23.Text) - (Val(Label33.Text) * Val(TextBox18.Text) / 100) - Val(TextBox17.Text) + Val(Label25.Text)
@@ -104,7 +104,7 @@ Partial Public Class Form143
                     TextBox6.Text = llpp.ToString(countn)
                     ttr = 0
                 Else
-                    If bas37 = 1 Then
+                    If bas37 = "1" Then
                         llpp = Val(Label22.Text) - Val(Label23.Text) - Val(TextBox17.Text) + Val(Label25.Text)
                     Else
                         llpp = Val(Label22.Text) - Val(Label23.Text) - Val(TextBox17.Text)
@@ -113,7 +113,7 @@ Partial Public Class Form143
                 End If
             ElseIf RadioButton4.Checked = True Then
                 If Val(TextBox18.Text) > 0 Then
-                    If bas37 = 1 Then
+                    If bas37 = "1" Then
                         ' This takes off Label33 minus Label33 / TextBox18. Example: 200 and 4
                         ' take off 200 - 50 = 150. The check above keeps the divisor above zero.
                         llpp = Val(Label22.Text) - Val(Label23.Text) - ((Val(Label33.Text) - (Val(Label33.Text) / Val(TextBox18.Text)))) - Val(TextBox17.Text) + Val(Label25.Text)
@@ -125,7 +125,7 @@ Partial Public Class Form143
                     ' A zero or negative TextBox18 is written back as 0. That fires
                     ' TextBox18_TextChanged, which runs tut().
                     TextBox18.Text = 0
-                    If bas37 = 1 Then
+                    If bas37 = "1" Then
                         llpp = Val(Label22.Text) - Val(Label23.Text) - Val(TextBox17.Text) + Val(Label25.Text)
                     Else
                         llpp = Val(Label22.Text) - Val(Label23.Text) - Val(TextBox17.Text)

@@ -214,7 +214,8 @@ Partial Public Class Form177
                     Column15.Visible = False
                 ElseIf bas510 = 1 Then
                     Column15.Visible = True
-                    Column15.Width = bas511
+                    ' The name column's width, as Column2 above (bas511 is the currency's fraction name).
+                    Column15.Width = bas514
                     Column2.Visible = False
                 End If
                 '-----------------------

@@ -149,7 +149,7 @@ Partial Public Class Form256
                 bs11 = "Payment Request"
             End If
             ' The program name is printed only when bas63 is empty or zero.
-            If bas63 = "" Or bas63 = 0 Then
+            If bas63 = "" Or bas63 = "0" Then
                 If close_lan = "1" Or close_lan = "3" Then
                     bs12 = "برنامج أكمي للمحاسبة"
                 ElseIf close_lan = "2" Then

@@ -33,6 +33,28 @@ Public Class CrossScreensTests
         Assert.Contains(ProgramFixture.User, f.ComboBox10.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
     End Sub
 
+    ' 2. With the settings a new company has, the purchase return prints (bas66) and a quotation saves (bas334),
+    ' with no conversion message (the tests' folder has no wph.jpg, of which the print tells).
+    <Fact>
+    Public Sub AReturnPrintsAndAQuotationSaves()
+        Dim r = SavedReturn()
+        ' The report wizard (Form69, from the main window's picture) makes the report headers the print reads.
+        Opened("Form69", Sub() Raise(program.MainForm().PictureBox3, "OnDoubleClick", EventArgs.Empty)).Close()
+        boxes.Texts.Clear()
+        Using New PrintDialogs
+            Opened("Form76", Sub() r.ToolStripButton4.PerformClick())
+        End Using
+        Dim q = Opened("Form167", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem54"))
+        Dim quotes = Rows("select * from billt1").Count
+        Dim line = CType(q, Form167).DataGridView1.Rows(0)
+        line.Cells("Column1").Value = "C33A" : line.Cells("Column2").Value = "C33 قلم" : line.Cells("Column3").Value = "1"
+        line.Cells("Column7").Value = "5" : line.Cells("Column9").Value = "5"
+        CType(q, Form167).ToolStripButton2.PerformClick()
+        Application.DoEvents()
+        Assert.True(Rows("select * from billt1").Count = quotes + 1, String.Join(" | ", boxes.Texts))
+        Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("Conversion"))
+    End Sub
+
     ' A purchase return (Form241) of two items saved on credit to a supplier and brought back by its number.
     Private Function SavedReturn() As Form241
         Dim f = Company()
