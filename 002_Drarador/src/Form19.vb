@@ -23,6 +23,8 @@ Partial Public Class Form19
     Dim strtdate, enddate, amlla, acc_name1, acc_name2, acc_name3, r1_n1, r1_n2 As String
     Dim mgm1, mgm2, mgm3, mgm4, mgm5, mgm6, r_ssd As Decimal
     Dim deb_to, cre_to, deb_to1, cre_to1, cre, deb11, cre11, taamlla As Decimal
+    ' cre's twin (else Module5's String deb is taken).
+    Dim deb As Decimal
     Private Sub Form19_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ToolStrip1.Renderer = New ToolStripProfessionalRenderer(mnuColoring)

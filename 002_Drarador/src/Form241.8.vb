@@ -242,6 +242,8 @@ Partial Public Class Form241
             totall = 0
 
             Dim cheky, obers As Integer
+            ' The line loop's own index (as Form115's): Module5's i is moved by update_mat, called for each line.
+            Dim i As Integer
             Dim acom, unite1, unite2, unite3, branch11 As String
             Dim tres, sari, moos, cou2, persent, sis, qu2, inccom As Decimal
 

@@ -382,6 +382,8 @@ Public Class Form99
         End Try
     End Function
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        ' The item loop's own index: list4 loops on Module5's i.
+        Dim i As Integer
         Try
             Me.Cursor = Cursors.WaitCursor
             ListBox4.Items.Clear()

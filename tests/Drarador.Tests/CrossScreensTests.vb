@@ -55,6 +55,19 @@ Public Class CrossScreensTests
         Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("Conversion"))
     End Sub
 
+    ' 3. A purchase return edited keeps both its lines (the line loop no longer runs on Module5's i, which update_mat
+    ' moves), with no message.
+    <Fact>
+    Public Sub AnEditedPurchaseReturnKeepsBothLines()
+        Dim r = SavedReturn()
+        Edit(r.DataGridView1, "Column3", "3", 0)
+        boxes.Texts.Clear()
+        r.ToolStripButton2.PerformClick()
+        Application.DoEvents()
+        Dim lines = Rows("select * from bill4 where bnumber = @p0", Modify_num(r.ToolStripTextBox1.Text))
+        Assert.True(lines.Count = 2 AndAlso boxes.Texts.Count = 0, lines.Count & ": " & String.Join(" | ", boxes.Texts))
+    End Sub
+
     ' A purchase return (Form241) of two items saved on credit to a supplier and brought back by its number.
     Private Function SavedReturn() As Form241
         Dim f = Company()
