@@ -223,9 +223,11 @@ Partial Public Class Form103
 
                 Next
 
-                Delet_record90(m_center, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                Delet_record90(m_center, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                Delet_record90(m_center, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                If m_center <> "" Then
+                    Delet_record90(m_center, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                    Delet_record90(m_center, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                    Delet_record90(m_center, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                End If
 
                 ''delete VAT
                 If ACC_VAT <> "" And bas653 = "1" Then

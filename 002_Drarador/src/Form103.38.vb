@@ -2220,9 +2220,11 @@ Partial Public Class Form103
                 Delet_record91("libraa19", "taa01", data_row89("bnumber"), "taa04", data_row89("bill40"), "taa07", "sales")
             Next
             ' The header accounts are cleared once, after all lines, for all three kinds.
-            Delet_record90(bas49, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
-            Delet_record90(bas49, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", gro1)
-            Delet_record90(bas49, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
+            If bas49 <> "" Then
+                Delet_record90(bas49, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
+                Delet_record90(bas49, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", gro1)
+                Delet_record90(bas49, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
+            End If
             If ACC_VAT <> "" And bas653 = "1" Then
                 Delet_record90(ACC_VAT, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
 

@@ -122,16 +122,20 @@ Partial Public Class Form115
                 Delet_record89(ACC_VAT, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
             End If
 
-            Delet_record89(co, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-            Delet_record89(co, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            If co <> "" Then
+                Delet_record89(co, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                Delet_record89(co, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            End If
 
             ' Journal rows are matched by kind plus a space plus the invoice number, the same text
             ' that Insert_record9 writes as its bkind below.
             delet_record2("daily", "bkind", "شراء آجل " & now_number_bill115)
             delet_record2("daily", "bkind", "شراء نقدي " & now_number_bill115)
 
-            Delet_record89(acc_dis, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-            Delet_record89(acc_dis, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            If acc_dis <> "" Then
+                Delet_record89(acc_dis, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                Delet_record89(acc_dis, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            End If
             Delet_record89(acc_tran, "bnumber", now_number_bill115, "bkind", "شراء آجل")
             Delet_record89(acc_tran, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
             Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء آجل")

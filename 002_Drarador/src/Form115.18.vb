@@ -407,8 +407,10 @@ Partial Class Form115
                     Delet_record89(ACC_VAT, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
                 End If
 
-                Delet_record89(ACC_Discount, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-                Delet_record89(ACC_Discount, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                If ACC_Discount <> "" Then
+                    Delet_record89(ACC_Discount, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                    Delet_record89(ACC_Discount, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                End If
 
 
                 ' Journal rows are matched on the kind text followed by a space and the invoice
@@ -417,8 +419,10 @@ Partial Class Form115
                 delet_record2("daily", "bkind", "شراء نقدي " & now_number_bill115)
 
 
-                Delet_record89(ACC_DISCOUNT_TABLE, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-                Delet_record89(ACC_DISCOUNT_TABLE, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                If ACC_DISCOUNT_TABLE <> "" Then
+                    Delet_record89(ACC_DISCOUNT_TABLE, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                    Delet_record89(ACC_DISCOUNT_TABLE, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                End If
 
                 Delet_record89(ACC_TRAN, "bnumber", now_number_bill115, "bkind", "شراء آجل")
                 Delet_record89(ACC_TRAN, "bnumber", now_number_bill115, "bkind", "شراء نقدي")

@@ -225,9 +225,12 @@ Partial Public Class Form176
             delet_record89(m5, "bnumber", now_number_bill, "acunt7", "i4")
             delet_record89(m5, "bnumber", now_number_bill, "acunt7", "i19")
 
-            delet_record89(m2, "bnumber", now_number_bill, "acunt7", "i3")
-            delet_record89(m2, "bnumber", now_number_bill, "acunt7", "i4")
-            delet_record89(m2, "bnumber", now_number_bill, "acunt7", "i19")
+            ' A credit return keeps the rate box's "1" as opp_aco (ComboBox4 = TextBox1), which is no account.
+            If data_Row89("opp_aco") <> "1" Then
+                delet_record89(m2, "bnumber", now_number_bill, "acunt7", "i3")
+                delet_record89(m2, "bnumber", now_number_bill, "acunt7", "i4")
+                delet_record89(m2, "bnumber", now_number_bill, "acunt7", "i19")
+            End If
 
             ' Unlike the other invoice accounts, m1 is deleted from only when it is not empty.
             If m1 <> "" Then

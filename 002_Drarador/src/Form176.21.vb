@@ -403,9 +403,12 @@ Partial Public Class Form176
                 delet_record89(tran2, "bnumber", now_number_bill, "acunt7", "i4")
                 delet_record89(tran2, "bnumber", now_number_bill, "acunt7", "i19")
 
-                delet_record89(opp_aco1, "bnumber", now_number_bill, "acunt7", "i3")
-                delet_record89(opp_aco1, "bnumber", now_number_bill, "acunt7", "i4")
-                delet_record89(opp_aco1, "bnumber", now_number_bill, "acunt7", "i19")
+                ' A credit return keeps the rate box's "1" as opp_aco (ComboBox4 = TextBox1), which is no account.
+                If data_row89("opp_aco") <> "1" Then
+                    delet_record89(opp_aco1, "bnumber", now_number_bill, "acunt7", "i3")
+                    delet_record89(opp_aco1, "bnumber", now_number_bill, "acunt7", "i4")
+                    delet_record89(opp_aco1, "bnumber", now_number_bill, "acunt7", "i19")
+                End If
 
 
                 delet_record89(vat2, "bnumber", now_number_bill, "acunt7", "i3")

@@ -180,15 +180,19 @@ Partial Public Class Form241
                     Call delet_record89(ACC_VAT, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
                     Call delet_record89(ACC_VAT, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
                 End If
-                Call delet_record89(acount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
-                Call delet_record89(acount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                If acount <> "" Then
+                    Call delet_record89(acount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+                    Call delet_record89(acount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                End If
 
                 ' Journal rows are matched on bkind text followed by a space and the invoice
                 ' number, for example "مرتجع شراء آجل 57".
                 Call delet_record2("daily", "bkind", "مرتجع شراء آجل " & now_number_bill115)
                 Call delet_record2("daily", "bkind", "مرتجع شراء نقدي " & now_number_bill115)
-                Call delet_record89(m_discount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
-                Call delet_record89(m_discount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                If m_discount <> "" Then
+                    Call delet_record89(m_discount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+                    Call delet_record89(m_discount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                End If
                 Call delet_record89(m_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
                 Call delet_record89(m_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
                 Call delet_record89(an, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")

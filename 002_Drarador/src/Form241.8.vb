@@ -124,8 +124,10 @@ Partial Public Class Form241
                 Delet_record89(ACC_VAT, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
             End If
 
-            Delet_record89(disc8, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
-            Delet_record89(disc8, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            If disc8 <> "" Then
+                Delet_record89(disc8, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                Delet_record89(disc8, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            End If
 
 
             '*********************************
@@ -137,8 +139,10 @@ Partial Public Class Form241
 
             '********************************
 
-            Delet_record89(tas3, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
-            Delet_record89(tas3, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            If tas3 <> "" Then
+                Delet_record89(tas3, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                Delet_record89(tas3, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            End If
 
             Delet_record89(tt_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
             Delet_record89(tt_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")

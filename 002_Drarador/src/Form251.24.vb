@@ -174,9 +174,11 @@ Partial Public Class Form251
                 Next ty
                 ' By this point tb_06 holds the m_center account set above, not the i18 extra
                 ' accounts.
-                Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                If tb_06 <> "" Then
+                    Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                    Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                    Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                End If
                 ' The VAT ledger is cleared only when an account is set and bas653 is "1".
                 If ACC_VAT <> "" And bas653 = "1" Then
                     Delet_record90(ACC_VAT, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)

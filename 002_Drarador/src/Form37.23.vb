@@ -177,9 +177,11 @@ Partial Public Class Form37
             delet_record90(mat, "bnumber", now_number_bill67, "acunt7", "i2", "acunt15", "1", "acunt11", data_row89("bill40"))
             delet_record90(mat, "bnumber", now_number_bill67, "acunt7", "i18", "acunt15", "1", "acunt11", data_row89("bill40"))
 
-            delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i1", "acunt15", "1", "acunt11", data_row89("bill40"))
-            delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i2", "acunt15", "1", "acunt11", data_row89("bill40"))
-            delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i18", "acunt15", "1", "acunt11", data_row89("bill40"))
+            If Acc_VAT <> "" Then
+                delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i1", "acunt15", "1", "acunt11", data_row89("bill40"))
+                delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i2", "acunt15", "1", "acunt11", data_row89("bill40"))
+                delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i18", "acunt15", "1", "acunt11", data_row89("bill40"))
+            End If
 
             If bas618 = "1" Then
                 delet_record90(smok_VAT, "bnumber", now_number_bill67, "acunt7", "i1", "acunt15", "1", "acunt11", data_row89("bill40"))

@@ -244,9 +244,11 @@ Partial Public Class Form67
             delet_record90(my_m_center, "bnumber", now_number_bill67, "acunt7", "i18", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
 
 
-            delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i1", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
-            delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i2", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
-            delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i18", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
+            If Acc_VAT <> "" Then
+                delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i1", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
+                delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i2", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
+                delet_record90(Acc_VAT, "bnumber", now_number_bill67, "acunt7", "i18", "acunt15", "1", "acunt11", data_row89.Item("bill40"))
+            End If
 
 
             ' The daily deletes pass their arguments in a different order: daily7 is matched to

@@ -267,9 +267,11 @@ Partial Public Class form253
                 Next
 
                 'حذف القيود
-                Delet_record90(Acc_bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                Delet_record90(Acc_bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                Delet_record90(Acc_bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                If Acc_bnumber <> "" Then
+                    Delet_record90(Acc_bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    Delet_record90(Acc_bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    Delet_record90(Acc_bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                End If
 
                 ' VAT entries are removed only when bill97 names an account and bas653 = "1".
                 If ACC_VAT <> "" And bas653 = "1" Then

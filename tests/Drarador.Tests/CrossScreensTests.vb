@@ -68,6 +68,29 @@ Public Class CrossScreensTests
         Assert.True(lines.Count = 2 AndAlso boxes.Texts.Count = 0, lines.Count & ": " & String.Join(" | ", boxes.Texts))
     End Sub
 
+    ' 4. A point-of-sale bill (Form67) saved with no VAT account is deleted with its question and notice only (the
+    ' clean-up no longer deletes from the empty VAT account's table).
+    <Fact>
+    Public Sub APointOfSaleBillDeletedWithNoVatAccountShowsNoMessage()
+        Dim f = Company()
+        Dim acc = Accounts(f, "3303:C33 صندوق:ميزانية:8", "3304:C33 مبيعات:متاجرة:6", "3307:C33 خصم:متاجرة:6")
+        bas652 = "67" : bas162 = acc(0) : bas163 = acc(1) : bas183 = acc(2) : reselbox = "الرئيسي"
+        Dim pos = CType(Opened("Form67", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0401")), Form67)
+        pos.TextBox1.Text = "C33A"
+        Raise(pos.TextBox1, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        pos.TextBox5.Text = "10"
+        Raise(pos.TextBox5, "OnLeave", EventArgs.Empty)
+        Using New PrintDialogs
+            Raise(pos.Label34, "OnClick", EventArgs.Empty)
+        End Using
+        Dim saved = Rows("select * from bill2 where bill31 = '1' order by serial")
+        Assert.True(saved.Count > 0, "not saved: " & String.Join(" | ", boxes.Texts))
+        Dim number = CStr(saved.Last()("bnumber"))
+        boxes.Texts.Clear()
+        Raise(pos.Label36, "OnClick", EventArgs.Empty)
+        Assert.True(Rows("select * from bill2 where bnumber = @p0", number).Count = 0 AndAlso boxes.Texts.Count = 2, String.Join(" | ", boxes.Texts))
+    End Sub
+
     ' A purchase return (Form241) of two items saved on credit to a supplier and brought back by its number.
     Private Function SavedReturn() As Form241
         Dim f = Company()
