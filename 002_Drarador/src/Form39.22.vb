@@ -53,7 +53,7 @@ Partial Public Class Form39
             ''''''''''''''''''''''''''''
             Call Label5_MouseMove(sender, j)
             ''''''''''''''''''''''''''''
-            delet_record("inven")
+            delet_record2("inven")
             ''''''''''''''''''''''''''''
             delet_record1("inven")
             ''''''''''''''''''''''''''''

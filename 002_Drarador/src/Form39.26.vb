@@ -107,7 +107,7 @@ Partial Public Class Form39
 
     Private Sub Form39_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' On closing, the temporary inven, tdebt, sthade and tbalance data is cleared.
-        delet_record("inven")
+        delet_record2("inven")
         delet_record1("inven")
 
         delet_record2("tdebt")
