@@ -261,9 +261,11 @@ Partial Public Class Form103
                 Delet_record90(acount, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
                 Delet_record90(acount, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
                 Delet_record90(acount, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
-                Delet_record90(opp_acount, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                Delet_record90(opp_acount, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                Delet_record90(opp_acount, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                If opp_acount <> "" Then
+                    Delet_record90(opp_acount, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                    Delet_record90(opp_acount, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                    Delet_record90(opp_acount, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                End If
                 If Not TextBox2.Text = "" Then
                     Delet_record90(acount1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
                     Delet_record90(acount1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)

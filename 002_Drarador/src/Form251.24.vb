@@ -207,9 +207,11 @@ Partial Public Class Form251
                 Delet_record90(tb_03, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
                 Delet_record90(tb_03, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
                 Delet_record90(tb_03, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                Delet_record90(tb_02, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                Delet_record90(tb_02, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                Delet_record90(tb_02, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                If tb_02 <> "" Then
+                    Delet_record90(tb_02, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                    Delet_record90(tb_02, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                    Delet_record90(tb_02, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                End If
 
                 ' The items account ledger is cleared only while TextBox2 on the form has
                 ' text.

@@ -1330,17 +1330,21 @@ Partial Public Class Form251
                 Delet_record90(ACC_VAT11, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
 
             End If
-            Delet_record90(bas01, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
+            If bas01 <> "" Then
+                Delet_record90(bas01, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
 
-            Delet_record90(bas01, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", gro1)
+                Delet_record90(bas01, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", gro1)
 
-            Delet_record90(bas01, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
+                Delet_record90(bas01, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
+            End If
 
-            Delet_record90(bas03, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
+            If bas03 <> "" Then
+                Delet_record90(bas03, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", gro1)
 
-            Delet_record90(bas03, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", gro1)
+                Delet_record90(bas03, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", gro1)
 
-            Delet_record90(bas03, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
+                Delet_record90(bas03, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", gro1)
+            End If
 
             ' For daily, daily7 carries the kind and daily8 the bill number, the reverse of the
             ' account-table calls. Each kind is cleared twice: once for branch gro1 and once for

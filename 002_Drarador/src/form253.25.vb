@@ -306,9 +306,11 @@ Partial Public Class form253
                 Delet_record90(Acc_hsom, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
                 Delet_record90(Acc_hsom, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
 
-                Delet_record90(Acc_tasnif, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                Delet_record90(Acc_tasnif, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                Delet_record90(Acc_tasnif, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                If Acc_tasnif <> "" Then
+                    Delet_record90(Acc_tasnif, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    Delet_record90(Acc_tasnif, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    Delet_record90(Acc_tasnif, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                End If
 
                 ' The customer account entries are removed only when TextBox2 has text. TextBox2
                 ' is cleared later, so this must run before the form reset.
