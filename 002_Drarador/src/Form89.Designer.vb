@@ -318,7 +318,7 @@ Partial Class Form89
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 2
-        Me.Label63.Text = ""
+        Me.Label63.Text = "اسم حساب العميل"
         '
         'TextBox59
         '
@@ -785,7 +785,7 @@ Partial Class Form89
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 62
-        Me.Label35.Text = ""
+        Me.Label35.Text = "العنوان"
         '
         'TextBox28
         '
@@ -815,7 +815,7 @@ Partial Class Form89
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 66
-        Me.Label34.Text = ""
+        Me.Label34.Text = "هاتف المنزل"
         '
         'TextBox31
         '

@@ -75,7 +75,9 @@ Public Class CaptionsTests
     ' TextBox9), the box has its label on its other side (Form10 Label33, Form209 Label5, Label27, Form256 Label28,
     ' Form117 Label16, Label18, Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
     ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
-    ' Form146 Label24, Label38, Label216).
+    ' Form146 Label24, Label38, Label216). Form89: its other boxes save drarador004 columns that no other code reads
+    ' (taa26-taa30, taa37-taa77; taa77 is only numbered from 1001), or the box has its label on its other side (Label31,
+    ' Label33, Label38, Label52, Label72, Label74).
     Private Shared ReadOnly UnknownCaptions As String() = {
         "Form10.Label32", "Form10.Label33", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
         "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1",
@@ -86,18 +88,26 @@ Public Class CaptionsTests
         "Form117.Label31", "Form117.Label35", "Form213.Label22", "Form213.Label24", "Form213.Label29",
         "Form213.Label35", "Form213.Label52", "Form213.Label56", "Form213.Label62", "Form165.Label30",
         "Form146.Label2", "Form146.Label4", "Form146.Label15", "Form146.Label16", "Form146.Label24",
-        "Form146.Label32", "Form146.Label38", "Form146.Label216"}
+        "Form146.Label32", "Form146.Label38", "Form146.Label216",
+        "Form89.Label20", "Form89.Label27", "Form89.Label28", "Form89.Label29", "Form89.Label31", "Form89.Label33",
+        "Form89.Label36", "Form89.Label37", "Form89.Label38", "Form89.Label39", "Form89.Label41", "Form89.Label42",
+        "Form89.Label43", "Form89.Label44", "Form89.Label45", "Form89.Label46", "Form89.Label47", "Form89.Label48",
+        "Form89.Label49", "Form89.Label50", "Form89.Label52", "Form89.Label53", "Form89.Label54", "Form89.Label55",
+        "Form89.Label56", "Form89.Label57", "Form89.Label58", "Form89.Label59", "Form89.Label60", "Form89.Label61",
+        "Form89.Label62", "Form89.Label64", "Form89.Label65", "Form89.Label66", "Form89.Label67", "Form89.Label68",
+        "Form89.Label69", "Form89.Label70", "Form89.Label72", "Form89.Label73", "Form89.Label74", "Form89.Label75",
+        "Form89.Label76", "Form89.Label77", "Form89.Label78"}
 
     ' Issue 39: the file options, the cheque layout card, the maintenance contract card and report, the payment order,
-    ' the service transaction, the total sales journal and the manufacturing order name each input box by a label
-    ' beside it: no visible label right beside a text, list, date or number box is empty.
+    ' the service transaction, the total sales journal, the manufacturing order and the instalment card name
+    ' each input box by a label beside it: no visible label right beside a text, list, date or number box is empty.
     <Fact>
     Public Sub EveryInputBoxHasItsCaption()
         program.MainForm()
         Dim empty As New List(Of String)
         Using boxes As New MessageBoxes, dialogs As New ModalCloser
             For Each t In {GetType(Form10), GetType(Form184), GetType(Form209), GetType(Form256), GetType(Form117),
-                           GetType(Form213), GetType(Form165), GetType(Form146)}
+                           GetType(Form213), GetType(Form165), GetType(Form146), GetType(Form89)}
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(t), Form)
                 dialogs.Screen = f
