@@ -957,7 +957,7 @@ Partial Class Form87
         Me.Label121.Name = "Label121"
         Me.Label121.Size = New System.Drawing.Size(120, 20)
         Me.Label121.TabIndex = 6
-        Me.Label121.Text = ""
+        Me.Label121.Text = "جهة التقسيط"
         '
         'TextBox97
         '
@@ -972,7 +972,7 @@ Partial Class Form87
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New System.Drawing.Size(120, 20)
         Me.Label122.TabIndex = 8
-        Me.Label122.Text = ""
+        Me.Label122.Text = "القسط الشهري"
         '
         'TextBox98
         '
@@ -987,7 +987,7 @@ Partial Class Form87
         Me.Label123.Name = "Label123"
         Me.Label123.Size = New System.Drawing.Size(120, 20)
         Me.Label123.TabIndex = 10
-        Me.Label123.Text = ""
+        Me.Label123.Text = "عدد الأشهر"
         '
         'TextBox99
         '
@@ -1002,7 +1002,7 @@ Partial Class Form87
         Me.Label124.Name = "Label124"
         Me.Label124.Size = New System.Drawing.Size(120, 20)
         Me.Label124.TabIndex = 12
-        Me.Label124.Text = ""
+        Me.Label124.Text = "الدفعة الأولى"
         '
         'Label125
         '
@@ -1073,7 +1073,7 @@ Partial Class Form87
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 1
-        Me.Label14.Text = ""
+        Me.Label14.Text = "السعر"
         '
         'Label119
         '
@@ -1104,7 +1104,7 @@ Partial Class Form87
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New System.Drawing.Size(120, 20)
         Me.Label129.TabIndex = 5
-        Me.Label129.Text = ""
+        Me.Label129.Text = "رسوم نقل الملكية"
         '
         'RadioButton3
         '

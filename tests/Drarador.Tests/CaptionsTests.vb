@@ -77,7 +77,10 @@ Public Class CaptionsTests
     ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
     ' Form146 Label24, Label38, Label216). Form89: its other boxes save drarador004 columns that no other code reads
     ' (taa26-taa30, taa37-taa77; taa77 is only numbered from 1001), or the box has its label on its other side (Label31,
-    ' Label33, Label38, Label52, Label72, Label74).
+    ' Label33, Label38, Label52, Label72, Label74). Form87: its boxes save cc1 columns that no code names; the sibling
+    ' real-estate card Form88 names only the instalment boxes the code uses alike, and gives Label107 and Label118 to
+    ' other fields; the save names nothing when it turns Label3, Label4, Label5 red for an empty ComboBox3, ComboBox4,
+    ' TextBox1.
     Private Shared ReadOnly UnknownCaptions As String() = {
         "Form10.Label32", "Form10.Label33", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
         "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1",
@@ -96,18 +99,33 @@ Public Class CaptionsTests
         "Form89.Label56", "Form89.Label57", "Form89.Label58", "Form89.Label59", "Form89.Label60", "Form89.Label61",
         "Form89.Label62", "Form89.Label64", "Form89.Label65", "Form89.Label66", "Form89.Label67", "Form89.Label68",
         "Form89.Label69", "Form89.Label70", "Form89.Label72", "Form89.Label73", "Form89.Label74", "Form89.Label75",
-        "Form89.Label76", "Form89.Label77", "Form89.Label78"}
+        "Form89.Label76", "Form89.Label77", "Form89.Label78",
+        "Form87.Label1", "Form87.Label2", "Form87.Label3", "Form87.Label4", "Form87.Label5", "Form87.Label16",
+        "Form87.Label17", "Form87.Label18", "Form87.Label19", "Form87.Label20", "Form87.Label21", "Form87.Label23",
+        "Form87.Label24", "Form87.Label25", "Form87.Label26", "Form87.Label27", "Form87.Label28", "Form87.Label29",
+        "Form87.Label30", "Form87.Label31", "Form87.Label32", "Form87.Label33", "Form87.Label34", "Form87.Label35",
+        "Form87.Label36", "Form87.Label38", "Form87.Label39", "Form87.Label40", "Form87.Label42", "Form87.Label43",
+        "Form87.Label44", "Form87.Label45", "Form87.Label46", "Form87.Label50", "Form87.Label52", "Form87.Label57",
+        "Form87.Label59", "Form87.Label60", "Form87.Label61", "Form87.Label62", "Form87.Label63", "Form87.Label64",
+        "Form87.Label65", "Form87.Label66", "Form87.Label67", "Form87.Label68", "Form87.Label69", "Form87.Label70",
+        "Form87.Label71", "Form87.Label72", "Form87.Label75", "Form87.Label76", "Form87.Label77", "Form87.Label78",
+        "Form87.Label79", "Form87.Label80", "Form87.Label81", "Form87.Label82", "Form87.Label83", "Form87.Label84",
+        "Form87.Label85", "Form87.Label86", "Form87.Label87", "Form87.Label88", "Form87.Label89", "Form87.Label90",
+        "Form87.Label91", "Form87.Label92", "Form87.Label93", "Form87.Label95", "Form87.Label96", "Form87.Label97",
+        "Form87.Label98", "Form87.Label100", "Form87.Label101", "Form87.Label102", "Form87.Label103",
+        "Form87.Label104", "Form87.Label105", "Form87.Label106", "Form87.Label107", "Form87.Label109",
+        "Form87.Label110", "Form87.Label118"}
 
     ' Issue 39: the file options, the cheque layout card, the maintenance contract card and report, the payment order,
-    ' the service transaction, the total sales journal, the manufacturing order and the instalment card name
-    ' each input box by a label beside it: no visible label right beside a text, list, date or number box is empty.
+    ' the service transaction, the total sales journal, the manufacturing order, the instalment card and the card
+    ' name each input box by a label beside it: no visible label right beside a text, list, date or number box is empty.
     <Fact>
     Public Sub EveryInputBoxHasItsCaption()
         program.MainForm()
         Dim empty As New List(Of String)
         Using boxes As New MessageBoxes, dialogs As New ModalCloser
             For Each t In {GetType(Form10), GetType(Form184), GetType(Form209), GetType(Form256), GetType(Form117),
-                           GetType(Form213), GetType(Form165), GetType(Form146), GetType(Form89)}
+                           GetType(Form213), GetType(Form165), GetType(Form146), GetType(Form89), GetType(Form87)}
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(t), Form)
                 dialogs.Screen = f
