@@ -190,7 +190,7 @@ Partial Class Form10
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(8, 362)
+        Me.ListBox2.Location = New System.Drawing.Point(312, 313)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 0
@@ -628,11 +628,11 @@ Partial Class Form10
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(8, 289)
+        Me.Label37.Location = New System.Drawing.Point(468, 433)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.Size = New System.Drawing.Size(250, 20)
         Me.Label37.TabIndex = 53
-        Me.Label37.Text = ""
+        Me.Label37.Text = "حساب البضاعة والمخزون طرف الميزانية"
         '
         'ListBox6
         '
@@ -751,7 +751,7 @@ Partial Class Form10
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(8, 342)
+        Me.TextBox3.Location = New System.Drawing.Point(312, 433)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 67

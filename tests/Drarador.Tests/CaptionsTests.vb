@@ -134,8 +134,7 @@ Public Class CaptionsTests
                 For Each l In All(f).OfType(Of Label)().Where(Function(x) x.Visible AndAlso x.Text = "")
                     If l.Parent.Controls.Cast(Of Control)().Any(Function(c) c.Visible AndAlso (TypeOf c Is TextBoxBase OrElse
                             TypeOf c Is ComboBox OrElse TypeOf c Is DateTimePicker OrElse TypeOf c Is UpDownBase) AndAlso
-                            Math.Abs((c.Top + c.Height / 2) - (l.Top + l.Height / 2)) < 12 AndAlso
-                            Math.Max(c.Left - l.Right, l.Left - c.Right) <= 10) Then empty.Add(t.Name & "." & l.Name)
+                            Beside(l, c)) Then empty.Add(t.Name & "." & l.Name)
                 Next
                 ProgramFixture.CloseOpened(before)
             Next
@@ -143,6 +142,23 @@ Public Class CaptionsTests
         empty = empty.Except(UnknownCaptions).ToList()
         Assert.True(empty.Count = 0, "empty labels beside input boxes: " & String.Join(", ", empty))
     End Sub
+
+    ' Issue 39: the file options' stock account box, which the save insists on, has its caption beside it.
+    <Fact>
+    Public Sub StockAccountBoxHasItsCaption()
+        program.MainForm()
+        Using boxes As New MessageBoxes, f As New Form10, dialogs As New ModalCloser With {.Screen = f}
+            f.Show()
+            Application.DoEvents()
+            Assert.Contains(f.Controls.OfType(Of Label)(), Function(l) l.Visible AndAlso
+                l.Text = "حساب البضاعة والمخزون طرف الميزانية" AndAlso Beside(l, f.TextBox3))
+        End Using
+    End Sub
+
+    Private Shared Function Beside(l As Control, c As Control) As Boolean
+        Return Math.Abs((c.Top + c.Height / 2) - (l.Top + l.Height / 2)) < 12 AndAlso
+            Math.Max(c.Left - l.Right, l.Left - c.Right) <= 10
+    End Function
 
     Private Shared Iterator Function All(c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
