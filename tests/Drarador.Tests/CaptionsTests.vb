@@ -75,7 +75,12 @@ Public Class CaptionsTests
     ' TextBox9), the box has its label on its other side (Form10 Label33, Form209 Label5, Label27, Form256 Label28,
     ' Form117 Label16, Label18, Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
     ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
-    ' Form146 Label24, Label38, Label216).
+    ' Form146 Label24, Label38, Label216). Form89: its other boxes save drarador004 columns that no other code reads
+    ' (taa26-taa30, taa37-taa77; taa77 is only numbered from 1001), or the box has its label on its other side (Label31,
+    ' Label33, Label38, Label52, Label72, Label74). Form87: its boxes save cc1 columns that no code names; the sibling
+    ' real-estate card Form88 names only the instalment boxes the code uses alike, and gives Label107 and Label118 to
+    ' other fields; the save names nothing when it turns Label3, Label4, Label5 red for an empty ComboBox3, ComboBox4,
+    ' TextBox1.
     Private Shared ReadOnly UnknownCaptions As String() = {
         "Form10.Label32", "Form10.Label33", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
         "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1",
@@ -86,18 +91,41 @@ Public Class CaptionsTests
         "Form117.Label31", "Form117.Label35", "Form213.Label22", "Form213.Label24", "Form213.Label29",
         "Form213.Label35", "Form213.Label52", "Form213.Label56", "Form213.Label62", "Form165.Label30",
         "Form146.Label2", "Form146.Label4", "Form146.Label15", "Form146.Label16", "Form146.Label24",
-        "Form146.Label32", "Form146.Label38", "Form146.Label216"}
+        "Form146.Label32", "Form146.Label38", "Form146.Label216",
+        "Form89.Label20", "Form89.Label27", "Form89.Label28", "Form89.Label29", "Form89.Label31", "Form89.Label33",
+        "Form89.Label36", "Form89.Label37", "Form89.Label38", "Form89.Label39", "Form89.Label41", "Form89.Label42",
+        "Form89.Label43", "Form89.Label44", "Form89.Label45", "Form89.Label46", "Form89.Label47", "Form89.Label48",
+        "Form89.Label49", "Form89.Label50", "Form89.Label52", "Form89.Label53", "Form89.Label54", "Form89.Label55",
+        "Form89.Label56", "Form89.Label57", "Form89.Label58", "Form89.Label59", "Form89.Label60", "Form89.Label61",
+        "Form89.Label62", "Form89.Label64", "Form89.Label65", "Form89.Label66", "Form89.Label67", "Form89.Label68",
+        "Form89.Label69", "Form89.Label70", "Form89.Label72", "Form89.Label73", "Form89.Label74", "Form89.Label75",
+        "Form89.Label76", "Form89.Label77", "Form89.Label78",
+        "Form87.Label1", "Form87.Label2", "Form87.Label3", "Form87.Label4", "Form87.Label5", "Form87.Label16",
+        "Form87.Label17", "Form87.Label18", "Form87.Label19", "Form87.Label20", "Form87.Label21", "Form87.Label23",
+        "Form87.Label24", "Form87.Label25", "Form87.Label26", "Form87.Label27", "Form87.Label28", "Form87.Label29",
+        "Form87.Label30", "Form87.Label31", "Form87.Label32", "Form87.Label33", "Form87.Label34", "Form87.Label35",
+        "Form87.Label36", "Form87.Label38", "Form87.Label39", "Form87.Label40", "Form87.Label42", "Form87.Label43",
+        "Form87.Label44", "Form87.Label45", "Form87.Label46", "Form87.Label50", "Form87.Label52", "Form87.Label57",
+        "Form87.Label59", "Form87.Label60", "Form87.Label61", "Form87.Label62", "Form87.Label63", "Form87.Label64",
+        "Form87.Label65", "Form87.Label66", "Form87.Label67", "Form87.Label68", "Form87.Label69", "Form87.Label70",
+        "Form87.Label71", "Form87.Label72", "Form87.Label75", "Form87.Label76", "Form87.Label77", "Form87.Label78",
+        "Form87.Label79", "Form87.Label80", "Form87.Label81", "Form87.Label82", "Form87.Label83", "Form87.Label84",
+        "Form87.Label85", "Form87.Label86", "Form87.Label87", "Form87.Label88", "Form87.Label89", "Form87.Label90",
+        "Form87.Label91", "Form87.Label92", "Form87.Label93", "Form87.Label95", "Form87.Label96", "Form87.Label97",
+        "Form87.Label98", "Form87.Label100", "Form87.Label101", "Form87.Label102", "Form87.Label103",
+        "Form87.Label104", "Form87.Label105", "Form87.Label106", "Form87.Label107", "Form87.Label109",
+        "Form87.Label110", "Form87.Label118"}
 
     ' Issue 39: the file options, the cheque layout card, the maintenance contract card and report, the payment order,
-    ' the service transaction, the total sales journal and the manufacturing order name each input box by a label
-    ' beside it: no visible label right beside a text, list, date or number box is empty.
+    ' the service transaction, the total sales journal, the manufacturing order, the instalment card and the card
+    ' name each input box by a label beside it: no visible label right beside a text, list, date or number box is empty.
     <Fact>
     Public Sub EveryInputBoxHasItsCaption()
         program.MainForm()
         Dim empty As New List(Of String)
         Using boxes As New MessageBoxes, dialogs As New ModalCloser
             For Each t In {GetType(Form10), GetType(Form184), GetType(Form209), GetType(Form256), GetType(Form117),
-                           GetType(Form213), GetType(Form165), GetType(Form146)}
+                           GetType(Form213), GetType(Form165), GetType(Form146), GetType(Form89), GetType(Form87)}
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(t), Form)
                 dialogs.Screen = f
@@ -106,8 +134,7 @@ Public Class CaptionsTests
                 For Each l In All(f).OfType(Of Label)().Where(Function(x) x.Visible AndAlso x.Text = "")
                     If l.Parent.Controls.Cast(Of Control)().Any(Function(c) c.Visible AndAlso (TypeOf c Is TextBoxBase OrElse
                             TypeOf c Is ComboBox OrElse TypeOf c Is DateTimePicker OrElse TypeOf c Is UpDownBase) AndAlso
-                            Math.Abs((c.Top + c.Height / 2) - (l.Top + l.Height / 2)) < 12 AndAlso
-                            Math.Max(c.Left - l.Right, l.Left - c.Right) <= 10) Then empty.Add(t.Name & "." & l.Name)
+                            Beside(l, c)) Then empty.Add(t.Name & "." & l.Name)
                 Next
                 ProgramFixture.CloseOpened(before)
             Next
@@ -115,6 +142,23 @@ Public Class CaptionsTests
         empty = empty.Except(UnknownCaptions).ToList()
         Assert.True(empty.Count = 0, "empty labels beside input boxes: " & String.Join(", ", empty))
     End Sub
+
+    ' Issue 39: the file options' stock account box, which the save insists on, has its caption beside it.
+    <Fact>
+    Public Sub StockAccountBoxHasItsCaption()
+        program.MainForm()
+        Using boxes As New MessageBoxes, f As New Form10, dialogs As New ModalCloser With {.Screen = f}
+            f.Show()
+            Application.DoEvents()
+            Assert.Contains(f.Controls.OfType(Of Label)(), Function(l) l.Visible AndAlso
+                l.Text = "حساب البضاعة والمخزون طرف الميزانية" AndAlso Beside(l, f.TextBox3))
+        End Using
+    End Sub
+
+    Private Shared Function Beside(l As Control, c As Control) As Boolean
+        Return Math.Abs((c.Top + c.Height / 2) - (l.Top + l.Height / 2)) < 12 AndAlso
+            Math.Max(c.Left - l.Right, l.Left - c.Right) <= 10
+    End Function
 
     Private Shared Iterator Function All(c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
