@@ -299,14 +299,14 @@ Partial Class Form89
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(8, 58)
+        Me.TextBox4.Location = New System.Drawing.Point(134, 58)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 0
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(8, 78)
+        Me.ListBox3.Location = New System.Drawing.Point(134, 78)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
         Me.ListBox3.TabIndex = 1
@@ -314,7 +314,7 @@ Partial Class Form89
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(164, 58)
+        Me.Label63.Location = New System.Drawing.Point(290, 58)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 2
@@ -322,14 +322,14 @@ Partial Class Form89
         '
         'TextBox59
         '
-        Me.TextBox59.Location = New System.Drawing.Point(290, 58)
+        Me.TextBox59.Location = New System.Drawing.Point(290, 885)
         Me.TextBox59.Name = "TextBox59"
         Me.TextBox59.Size = New System.Drawing.Size(150, 20)
         Me.TextBox59.TabIndex = 3
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(446, 58)
+        Me.Label64.Location = New System.Drawing.Point(446, 885)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 4
@@ -441,19 +441,19 @@ Partial Class Form89
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(8, 136)
+        Me.Label71.Location = New System.Drawing.Point(164, 188)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 19
-        Me.Label71.Text = ""
+        Me.Label71.Text = "الدفعة الأولى"
         '
         'Label72
         '
-        Me.Label72.Location = New System.Drawing.Point(134, 136)
+        Me.Label72.Location = New System.Drawing.Point(446, 188)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(120, 20)
         Me.Label72.TabIndex = 20
-        Me.Label72.Text = ""
+        Me.Label72.Text = "تاريخ الدفعة الأولى"
         '
         'TextBox68
         '
@@ -472,11 +472,11 @@ Partial Class Form89
         '
         'Label74
         '
-        Me.Label74.Location = New System.Drawing.Point(542, 136)
+        Me.Label74.Location = New System.Drawing.Point(728, 188)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(120, 20)
         Me.Label74.TabIndex = 23
-        Me.Label74.Text = ""
+        Me.Label74.Text = "فترة الأقساط"
         '
         'TextBox69
         '
@@ -547,7 +547,7 @@ Partial Class Form89
         '
         'DateTimePicker4
         '
-        Me.DateTimePicker4.Location = New System.Drawing.Point(164, 188)
+        Me.DateTimePicker4.Location = New System.Drawing.Point(290, 188)
         Me.DateTimePicker4.Name = "DateTimePicker4"
         Me.DateTimePicker4.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker4.TabIndex = 33
@@ -555,28 +555,28 @@ Partial Class Form89
         'ComboBox11
         '
         Me.ComboBox11.Items.AddRange(New Object() {"شهري", "اسبوعي"})
-        Me.ComboBox11.Location = New System.Drawing.Point(320, 188)
+        Me.ComboBox11.Location = New System.Drawing.Point(572, 188)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox11.TabIndex = 34
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(476, 188)
+        Me.TextBox22.Location = New System.Drawing.Point(464, 301)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(150, 20)
         Me.TextBox22.TabIndex = 35
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(632, 188)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(290, 188)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 36
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(788, 188)
+        Me.TextBox14.Location = New System.Drawing.Point(214, 591)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 20)
         Me.TextBox14.TabIndex = 37
@@ -758,19 +758,19 @@ Partial Class Form89
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(290, 483)
+        Me.Label32.Location = New System.Drawing.Point(652, 591)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 59
-        Me.Label32.Text = ""
+        Me.Label32.Text = "اسم العميل"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(416, 483)
+        Me.Label31.Location = New System.Drawing.Point(370, 591)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 60
-        Me.Label31.Text = ""
+        Me.Label31.Text = "رصيد الحساب"
         '
         'TextBox30
         '
@@ -796,11 +796,11 @@ Partial Class Form89
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(8, 509)
+        Me.Label33.Location = New System.Drawing.Point(620, 327)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 64
-        Me.Label33.Text = ""
+        Me.Label33.Text = "عدد الأقساط"
         '
         'TextBox29
         '
@@ -849,11 +849,11 @@ Partial Class Form89
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(8, 535)
+        Me.Label38.Location = New System.Drawing.Point(620, 301)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 71
-        Me.Label38.Text = ""
+        Me.Label38.Text = "القسط"
         '
         'TextBox33
         '
@@ -1080,11 +1080,11 @@ Partial Class Form89
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(728, 755)
+        Me.Label51.Location = New System.Drawing.Point(370, 617)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 96
-        Me.Label51.Text = ""
+        Me.Label51.Text = "هاتف العمل"
         '
         'TextBox43
         '
@@ -1110,11 +1110,11 @@ Partial Class Form89
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(446, 781)
+        Me.Label52.Location = New System.Drawing.Point(652, 617)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 100
-        Me.Label52.Text = ""
+        Me.Label52.Text = "رقم الجوال"
         '
         'TextBox46
         '
@@ -1282,7 +1282,7 @@ Partial Class Form89
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(290, 885)
+        Me.Label40.Location = New System.Drawing.Point(8, 58)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 123
@@ -1290,7 +1290,7 @@ Partial Class Form89
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(416, 885)
+        Me.TextBox13.Location = New System.Drawing.Point(464, 327)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
         Me.TextBox13.TabIndex = 124
@@ -1339,7 +1339,7 @@ Partial Class Form89
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(632, 911)
+        Me.TextBox12.Location = New System.Drawing.Point(496, 591)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(150, 20)
         Me.TextBox12.TabIndex = 131
@@ -1353,14 +1353,14 @@ Partial Class Form89
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(8, 937)
+        Me.TextBox10.Location = New System.Drawing.Point(214, 617)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
         Me.TextBox10.TabIndex = 133
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(164, 937)
+        Me.TextBox9.Location = New System.Drawing.Point(496, 617)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
         Me.TextBox9.TabIndex = 134

@@ -76,8 +76,7 @@ Public Class CaptionsTests
     ' Form117 Label16, Label18, Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
     ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
     ' Form146 Label24, Label38, Label216). Form89: its other boxes save drarador004 columns that no other code reads
-    ' (taa26-taa30, taa37-taa77; taa77 is only numbered from 1001), or the box has its label on its other side (Label31,
-    ' Label33, Label38, Label52, Label72, Label74). Form87: its boxes save cc1 columns that no code names; the sibling
+    ' (taa26-taa30, taa37-taa77; taa77 is only numbered from 1001). Form87: its boxes save cc1 columns that no code names; the sibling
     ' real-estate card Form88 names only the instalment boxes the code uses alike, and gives Label107 and Label118 to
     ' other fields; the save names nothing when it turns Label3, Label4, Label5 red for an empty ComboBox3, ComboBox4,
     ' TextBox1.
@@ -92,13 +91,12 @@ Public Class CaptionsTests
         "Form213.Label35", "Form213.Label52", "Form213.Label56", "Form213.Label62", "Form165.Label30",
         "Form146.Label2", "Form146.Label4", "Form146.Label15", "Form146.Label16", "Form146.Label24",
         "Form146.Label32", "Form146.Label38", "Form146.Label216",
-        "Form89.Label20", "Form89.Label27", "Form89.Label28", "Form89.Label29", "Form89.Label31", "Form89.Label33",
-        "Form89.Label36", "Form89.Label37", "Form89.Label38", "Form89.Label39", "Form89.Label41", "Form89.Label42",
+        "Form89.Label20", "Form89.Label27", "Form89.Label28", "Form89.Label29", "Form89.Label36", "Form89.Label37", "Form89.Label39", "Form89.Label41", "Form89.Label42",
         "Form89.Label43", "Form89.Label44", "Form89.Label45", "Form89.Label46", "Form89.Label47", "Form89.Label48",
-        "Form89.Label49", "Form89.Label50", "Form89.Label52", "Form89.Label53", "Form89.Label54", "Form89.Label55",
+        "Form89.Label49", "Form89.Label50", "Form89.Label53", "Form89.Label54", "Form89.Label55",
         "Form89.Label56", "Form89.Label57", "Form89.Label58", "Form89.Label59", "Form89.Label60", "Form89.Label61",
         "Form89.Label62", "Form89.Label64", "Form89.Label65", "Form89.Label66", "Form89.Label67", "Form89.Label68",
-        "Form89.Label69", "Form89.Label70", "Form89.Label72", "Form89.Label73", "Form89.Label74", "Form89.Label75",
+        "Form89.Label69", "Form89.Label70", "Form89.Label73", "Form89.Label75",
         "Form89.Label76", "Form89.Label77", "Form89.Label78",
         "Form87.Label1", "Form87.Label2", "Form87.Label3", "Form87.Label4", "Form87.Label5", "Form87.Label16",
         "Form87.Label17", "Form87.Label18", "Form87.Label19", "Form87.Label20", "Form87.Label21", "Form87.Label23",
@@ -153,6 +151,31 @@ Public Class CaptionsTests
             Assert.Contains(f.Controls.OfType(Of Label)(), Function(l) l.Visible AndAlso
                 l.Text = "حساب البضاعة والمخزون طرف الميزانية" AndAlso Beside(l, f.TextBox3))
         End Using
+    End Sub
+
+    ' Issue 39: the instalment card's and the file options' main boxes have a caption beside them, and each "عرض
+    ' الحسابات" stands beside the box whose account list it opens (BOX/LABEL).
+    <Fact>
+    Public Sub MainBoxesHaveTheirCaptions()
+        program.MainForm()
+        Dim bare As New List(Of String)
+        Using boxes As New MessageBoxes, dialogs As New ModalCloser
+            For Each s In {(GetType(Form89), "TextBox4/Label40 TextBox20 DateTimePicker4 DateTimePicker1 ComboBox11 TextBox22 " &
+                            "TextBox14 TextBox13 TextBox12 TextBox10 TextBox9")}
+                Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim f = CType(Activator.CreateInstance(s.Item1), Form)
+                dialogs.Screen = f
+                f.Show()
+                Application.DoEvents()
+                For Each n In s.Item2.Split(" "c)
+                    Dim p = n.Split("/"c), c = f.Controls(p(0))
+                    If Not f.Controls.OfType(Of Label)().Any(Function(l) l.Visible AndAlso l.Text <> "" AndAlso
+                            (p.Length = 1 OrElse l.Name = p(1)) AndAlso Beside(l, c)) Then bare.Add(s.Item1.Name & "." & n)
+                Next
+                ProgramFixture.CloseOpened(before)
+            Next
+        End Using
+        Assert.True(bare.Count = 0, "boxes with no caption beside them: " & String.Join(", ", bare))
     End Sub
 
     Private Shared Function Beside(l As Control, c As Control) As Boolean
