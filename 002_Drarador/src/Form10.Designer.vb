@@ -173,6 +173,11 @@ Partial Class Form10
         Me.DateTimePicker4 = New System.Windows.Forms.DateTimePicker()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Panel5 = New System.Windows.Forms.Panel()
@@ -190,7 +195,7 @@ Partial Class Form10
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(312, 313)
+        Me.ListBox2.Location = New System.Drawing.Point(438, 313)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 0
@@ -198,7 +203,7 @@ Partial Class Form10
         '
         'ListBox4
         '
-        Me.ListBox4.Location = New System.Drawing.Point(164, 362)
+        Me.ListBox4.Location = New System.Drawing.Point(134, 351)
         Me.ListBox4.Name = "ListBox4"
         Me.ListBox4.Size = New System.Drawing.Size(250, 120)
         Me.ListBox4.TabIndex = 1
@@ -206,7 +211,7 @@ Partial Class Form10
         '
         'ListBox1
         '
-        Me.ListBox1.Location = New System.Drawing.Point(612, 389)
+        Me.ListBox1.Location = New System.Drawing.Point(572, 351)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(250, 120)
         Me.ListBox1.TabIndex = 2
@@ -504,11 +509,11 @@ Partial Class Form10
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(698, 193)
+        Me.Label28.Location = New System.Drawing.Point(164, 497)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 39
-        Me.Label28.Text = ""
+        Me.Label28.Text = "اسم العملة"
         '
         'Button5
         '
@@ -520,11 +525,11 @@ Partial Class Form10
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(8, 225)
+        Me.Label33.Location = New System.Drawing.Point(446, 497)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 41
-        Me.Label33.Text = ""
+        Me.Label33.Text = "اسم جزء العملة"
         '
         'TextBox20
         '
@@ -628,7 +633,7 @@ Partial Class Form10
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(468, 433)
+        Me.Label37.Location = New System.Drawing.Point(594, 433)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(250, 20)
         Me.Label37.TabIndex = 53
@@ -729,14 +734,14 @@ Partial Class Form10
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(446, 315)
+        Me.ComboBox3.Location = New System.Drawing.Point(8, 497)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox3.TabIndex = 64
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(602, 315)
+        Me.TextBox2.Location = New System.Drawing.Point(446, 315)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 65
@@ -751,35 +756,35 @@ Partial Class Form10
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(312, 433)
+        Me.TextBox3.Location = New System.Drawing.Point(438, 433)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 67
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(164, 342)
+        Me.TextBox4.Location = New System.Drawing.Point(134, 471)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 68
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(320, 342)
+        Me.ComboBox1.Location = New System.Drawing.Point(290, 497)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 69
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(476, 342)
+        Me.TextBox5.Location = New System.Drawing.Point(320, 342)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 70
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(632, 342)
+        Me.TextBox6.Location = New System.Drawing.Point(476, 342)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 71
@@ -824,7 +829,7 @@ Partial Class Form10
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(612, 369)
+        Me.TextBox8.Location = New System.Drawing.Point(572, 471)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 77
@@ -853,15 +858,55 @@ Partial Class Form10
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(270, 395)
+        Me.Label5.Location = New System.Drawing.Point(8, 471)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 81
         Me.Label5.Text = "عرض الحسابات"
         '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(290, 471)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(150, 20)
+        Me.Label1.TabIndex = 120
+        Me.Label1.Text = "حساب بضاعة اول المدة"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(728, 471)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(180, 20)
+        Me.Label2.TabIndex = 121
+        Me.Label2.Text = "حساب دائن رسوم مبيعات التبغ"
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(602, 315)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(150, 20)
+        Me.Label3.TabIndex = 122
+        Me.Label3.Text = "أول رقم لفواتير المبيعات"
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(632, 342)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(150, 20)
+        Me.Label4.TabIndex = 123
+        Me.Label4.Text = "نسبة ضريبة القيمة المضافة %"
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(612, 369)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(150, 20)
+        Me.Label6.TabIndex = 124
+        Me.Label6.Text = "نسبة ضريبة التبغ %"
+        '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(396, 395)
+        Me.Label10.Location = New System.Drawing.Point(312, 433)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 82
@@ -869,7 +914,7 @@ Partial Class Form10
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(522, 395)
+        Me.Label11.Location = New System.Drawing.Point(446, 471)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 83
@@ -930,7 +975,7 @@ Partial Class Form10
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 481)
+        Me.ClientSize = New System.Drawing.Size(990, 525)
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox1)
@@ -1012,6 +1057,11 @@ Partial Class Form10
         Me.Controls.Add(Me.DateTimePicker4)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Panel5)
@@ -1037,6 +1087,11 @@ Partial Class Form10
     Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton

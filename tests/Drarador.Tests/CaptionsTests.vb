@@ -72,7 +72,7 @@ Public Class CaptionsTests
     ' TextBox9, TextBox12, DomainUpDown2: taa23, taa25, taa17, taa05; Form256 TextBox1, TextBox4: taa03, taa06; Form117
     ' the transaction's details TextBox1-TextBox7, TextBox11, ComboBox5-ComboBox8: taa04-taa15, taa20; Form213 TextBox4,
     ' TextBox6: taa09, taa07; Form146 the two dates, TextBox3, TextBox4), a box no code reads (Form256 TextBox7,
-    ' TextBox9), the box has its label on its other side (Form10 Label33, Form209 Label5, Label27, Form256 Label28,
+    ' TextBox9), the box has its label on its other side (Form209 Label5, Label27, Form256 Label28,
     ' Form117 Label16, Label18, Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
     ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
     ' Form146 Label24, Label38, Label216). Form89: its other boxes save drarador004 columns that no other code reads
@@ -81,7 +81,7 @@ Public Class CaptionsTests
     ' other fields; the save names nothing when it turns Label3, Label4, Label5 red for an empty ComboBox3, ComboBox4,
     ' TextBox1.
     Private Shared ReadOnly UnknownCaptions As String() = {
-        "Form10.Label32", "Form10.Label33", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
+        "Form10.Label32", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
         "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1",
         "Form256.Label6", "Form256.Label7", "Form256.Label23", "Form256.Label27", "Form256.Label28",
         "Form256.Label29", "Form256.Label30", "Form117.Label4", "Form117.Label5", "Form117.Label6", "Form117.Label7",
@@ -161,7 +161,9 @@ Public Class CaptionsTests
         Dim bare As New List(Of String)
         Using boxes As New MessageBoxes, dialogs As New ModalCloser
             For Each s In {(GetType(Form89), "TextBox4/Label40 TextBox20 DateTimePicker4 DateTimePicker1 ComboBox11 TextBox22 " &
-                            "TextBox14 TextBox13 TextBox12 TextBox10 TextBox9")}
+                            "TextBox14 TextBox13 TextBox12 TextBox10 TextBox9"),
+                           (GetType(Form10), "TextBox4/Label5 TextBox8/Label11 TextBox3/Label10 TextBox4 TextBox8 ComboBox3 " &
+                            "ComboBox1 TextBox2 TextBox6 TextBox7")}
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(s.Item1), Form)
                 dialogs.Screen = f
