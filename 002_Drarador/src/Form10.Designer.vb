@@ -178,6 +178,8 @@ Partial Class Form10
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Panel5 = New System.Windows.Forms.Panel()
@@ -672,7 +674,7 @@ Partial Class Form10
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(582, 289)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(270, 395)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 58
@@ -904,6 +906,22 @@ Partial Class Form10
         Me.Label6.TabIndex = 124
         Me.Label6.Text = "نسبة ضريبة التبغ %"
         '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(582, 289)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(150, 20)
+        Me.Label7.TabIndex = 125
+        Me.Label7.Text = "عدد الخانات العشرية"
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(426, 395)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(120, 20)
+        Me.Label8.TabIndex = 126
+        Me.Label8.Text = "بداية السنة"
+        '
         'Label10
         '
         Me.Label10.Location = New System.Drawing.Point(312, 433)
@@ -1062,6 +1080,8 @@ Partial Class Form10
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Panel5)
@@ -1092,6 +1112,8 @@ Partial Class Form10
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton

@@ -163,7 +163,7 @@ Public Class CaptionsTests
             For Each s In {(GetType(Form89), "TextBox4/Label40 TextBox20 DateTimePicker4 DateTimePicker1 ComboBox11 TextBox22 " &
                             "TextBox14 TextBox13 TextBox12 TextBox10 TextBox9"),
                            (GetType(Form10), "TextBox4/Label5 TextBox8/Label11 TextBox3/Label10 TextBox4 TextBox8 ComboBox3 " &
-                            "ComboBox1 TextBox2 TextBox6 TextBox7")}
+                            "ComboBox1 TextBox2 TextBox6 TextBox7 TextBox1 DateTimePicker1")}
                 Dim before = Application.OpenForms.Cast(Of Form)().ToList()
                 Dim f = CType(Activator.CreateInstance(s.Item1), Form)
                 dialogs.Screen = f
