@@ -136,10 +136,14 @@ Partial Public Class Form115
                 Delet_record89(acc_dis, "bnumber", now_number_bill115, "bkind", "شراء آجل")
                 Delet_record89(acc_dis, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
             End If
-            Delet_record89(acc_tran, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-            Delet_record89(acc_tran, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
-            Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-            Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            If acc_tran <> "" Then
+                Delet_record89(acc_tran, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                Delet_record89(acc_tran, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            End If
+            If com_mat <> "" Then
+                Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            End If
             Delet_record89(aco, "bnumber", now_number_bill115, "bkind", "شراء آجل")
             Delet_record89(aco, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
             If acp <> "" Then

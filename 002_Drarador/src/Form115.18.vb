@@ -424,11 +424,15 @@ Partial Class Form115
                     Delet_record89(ACC_DISCOUNT_TABLE, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
                 End If
 
-                Delet_record89(ACC_TRAN, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-                Delet_record89(ACC_TRAN, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                If ACC_TRAN <> "" Then
+                    Delet_record89(ACC_TRAN, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                    Delet_record89(ACC_TRAN, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                End If
 
-                Delet_record89(amo4, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-                Delet_record89(amo4, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                If amo4 <> "" Then
+                    Delet_record89(amo4, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                    Delet_record89(amo4, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                End If
 
 
                 Delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "شراء آجل")

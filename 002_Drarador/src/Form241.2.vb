@@ -193,10 +193,14 @@ Partial Public Class Form241
                     Call delet_record89(m_discount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
                     Call delet_record89(m_discount, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
                 End If
-                Call delet_record89(m_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
-                Call delet_record89(m_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
-                Call delet_record89(an, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
-                Call delet_record89(an, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                If m_tran <> "" Then
+                    Call delet_record89(m_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+                    Call delet_record89(m_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                End If
+                If an <> "" Then
+                    Call delet_record89(an, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+                    Call delet_record89(an, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                End If
 
                 Call delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
                 Call delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")

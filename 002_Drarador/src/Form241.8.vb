@@ -144,11 +144,15 @@ Partial Public Class Form241
                 Delet_record89(tas3, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
             End If
 
-            Delet_record89(tt_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
-            Delet_record89(tt_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            If tt_tran <> "" Then
+                Delet_record89(tt_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                Delet_record89(tt_tran, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            End If
 
-            Delet_record89(addi, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
-            Delet_record89(addi, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            If addi <> "" Then
+                Delet_record89(addi, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                Delet_record89(addi, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            End If
 
             Delet_record89(cust33, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
             Delet_record89(cust33, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
