@@ -949,6 +949,9 @@ Partial Public Class Form1
             ' The payment kind a new sales invoice and order start on (selw, Form72's ComboBox15): cash, as the steps
             ' give the point of sale's (bas188).
             update_record15("basics", "selw", "نقدي")
+            ' The purchase invoice's and the purchase return's (payw, repayw: Form72's ComboBox5 and ComboBox8, which Form115 and
+            ' Form241 start on) likewise; the sales return (Form176) starts on bas406, which apd_bc gives "نقدي".
+            update_record15("basics", "payw", "نقدي") : update_record15("basics", "repayw", "نقدي")
             ' And those the quote, the order (Form167, Form143) and the purchase invoice and return (Form115, Form241) read, as Form72's save writes them from
             ' its untouched boxes: unchecked boxes "0" (CheckBox101's bas1, CheckBox9's bas10 and CheckBox8's bas138, which the transfer (Form66) reads, too), empty width boxes their
             ' "10"/"0"/"" fallback, the headings of TextBox135/134/131 and the fallbacks of TextBox46/47,

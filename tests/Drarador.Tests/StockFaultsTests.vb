@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
-' Issue 36: stock and manufacturing faults, each job driven through its screen from Form1's menus (accounts 36xx,
-' items I36..., the company's first store).
+' Issues 36 and 42: stock and manufacturing faults, each job driven through its screen from Form1's menus (accounts
+' 36xx and 42xx, items I36... and I42..., the company's first store).
 <Collection("program")>
 Public Class StockFaultsTests
     Private ReadOnly program As ProgramFixture
@@ -78,13 +78,100 @@ Public Class StockFaultsTests
                     End Sub)
     End Sub
 
-    ' An account made in the chart of accounts (Form113), as a trading account; its full name (acom).
-    Private Function Account(f As Form1, number As String, name As String) As String
+    ' Issue 42, Invoices > purchase invoice (Form115) of the new company: saved on the payment kind it starts on
+    ' (as the company is made), the invoice adds its items to the stock with the purchase's stock code.
+    <Fact>
+    Public Sub APurchaseInvoiceOnTheKindItStartsOnAddsItsStock()
+        Dim f = Company()
+        Dim item = Bought(f, "I42P1", "قلم ب42", 4, Nothing)
+        Dim row = Moves(item).Single()
+        Assert.Equal({"4", "i6"}, {CStr(Val(CStr(row("a_in")))), CStr(row("mat11"))})
+    End Sub
+
+    ' Issue 42, Invoices > material transfer (Form66): the transfer's out and in rows keep their quantities when
+    ' Stores > item movement (Form35) recalculates the item (update_mat).
+    <Fact>
+    Public Sub TransferRowsSurviveTheRecalculation()
+        Dim f = Company()
+        Dim item = Bought(f, "I42T1", "مسطرة ب42", 5, "آجل")
+        Dim stores = {CStr(Rows("select * from stores1 order by serial").First()("sname")), "I42 مستودع"}
+        If Rows("select * from stores1 where sname = 'I42 مستودع'").Count = 0 Then Call New Form62().insert_record1("stores1", "42", stores(1), "", "0", "I42 store", "", "")
+        If Rows("select * from treetable1 where mchek = '3'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage2
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox1.Text = "I42G" : d.TextBox2.Text = "مجموعة ب42"
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        WithScreens(Sub(boxes)
+                        Dim t = CType(Opened("Form66", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0407")), Form66)
+                        t.ToolStripButton1.PerformClick()
+                        Edit(t.DataGridView1, "Column1", "I42T1") : Edit(t.DataGridView1, "Column3", "2") : Edit(t.DataGridView1, "Column11", stores(0))
+                        t.ComboBox2.Text = stores(1)
+                        t.ToolStripButton2.PerformClick()
+                        Dim r = CType(Opened("Form35", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0602")), Form35)
+                        r.Label26.Text = "I42T1"
+                        r.ToolStripButton1.PerformClick()
+                    End Sub)
+        Assert.Equal(2.0, Val(CStr(Moves(item).Single(Function(r) CStr(r("bkind")) = "مناقلة إخراج")("a_out"))))
+        Assert.Equal(2.0, Val(CStr(Moves(item).Single(Function(r) CStr(r("bkind")) = "مناقلة إدخال")("a_in"))))
+    End Sub
+
+    ' Issue 42, Invoices > opening goods invoice (Form80): its stock row keeps its quantity when Stores > item
+    ' movement (Form35) recalculates the item (update_mat). The capital and opening-goods accounts and the
+    ' columns are given as Form72 saves them.
+    <Fact>
+    Public Sub OpeningStockIsCountedByTheRecalculation()
+        Dim f = Company()
+        Dim acc = {Account(f, "4204", "رأس المال ب42", "ميزانية"), Account(f, "4205", "بضاعة أول مدة ب42")}
+        Dim eraser = Item(f, "I42F1", "ممحاة ب42", acc(1))
+        Dim was = {mony, m_fm, bas683, bas697}
+        mony = acc(0) : m_fm = acc(1) : bas683 = "1" : bas697 = "1"
+        Try
+            WithScreens(Sub(boxes)
+                            Dim o = CType(Opened("Form80", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0408")), Form80)
+                            o.ComboBox2.Text = CStr(Rows("select * from stores1 order by serial").First()("sname"))
+                            Edit(o.DataGridView1, "Column7", "I42F1") : Edit(o.DataGridView1, "Column2", "5") : Edit(o.DataGridView1, "Column4", "2")
+                            o.ToolStripButton2.PerformClick()
+                            Dim r = CType(Opened("Form35", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0602")), Form35)
+                            r.Label26.Text = "I42F1"
+                            r.ToolStripButton1.PerformClick()
+                        End Sub)
+        Finally
+            mony = was(0) : m_fm = was(1) : bas683 = was(2) : bas697 = was(3)
+        End Try
+        Assert.Equal(5.0, Val(CStr(Moves(eraser).Single(Function(r) CStr(r("bkind")) = "أول مدة")("a_in"))))
+    End Sub
+
+    ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
+    ' box 4202 when cash, on the payment kind given (Nothing: the one the invoice starts on); its full name.
+    Private Function Bought(f As Form1, code As String, name As String, qty As Integer, kind As String) As String
+        Dim acc = {Account(f, "4201", "مشتريات ب42"), Account(f, "4202", "الصندوق ب42", "ميزانية"), Account(f, "4203", "مورد ب42", "ميزانية", True)}
+        Dim made = Item(f, code, name, acc(0))
+        WithScreens(Sub(boxes)
+                        Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                        Edit(p.DataGridView1, "Column1", code) : Edit(p.DataGridView1, "Column3", CStr(qty)) : Edit(p.DataGridView1, "Column7", "2")
+                        p.ComboBox7.Text = acc(0) : p.ComboBox4.Text = acc(1)
+                        p.TextBox2.Text = acc(2)
+                        Raise(p.TextBox2, "OnLeave", EventArgs.Empty)
+                        If kind IsNot Nothing Then p.ComboBox1.Text = kind
+                        p.ToolStripButton2.PerformClick()
+                    End Sub)
+        Return made
+    End Function
+
+    ' An account made in the chart of accounts (Form113), as a trading account (or of the kind given; a supplier with
+    ' RadioButton7, which copies it to the address book the invoices look suppliers up in); its full name (acom).
+    Private Function Account(f As Form1, number As String, name As String, Optional kind As String = "متاجرة", Optional supplier As Boolean = False) As String
         If Rows("select * from treetable where anumber = '" & number & "'").Count = 0 Then
             WithScreens(Sub()
                             Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
                             t.ToolStripButton1.PerformClick()
-                            t.TextBox1.Text = number : t.TextBox2.Text = name : t.ComboBox1.Text = "متاجرة"
+                            t.TextBox1.Text = number : t.TextBox2.Text = name : t.ComboBox1.Text = kind
+                            t.RadioButton7.Checked = supplier
                             t.ToolStripButton2.PerformClick()
                         End Sub)
         End If
