@@ -144,8 +144,10 @@ Partial Public Class Form115
                 Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء آجل")
                 Delet_record89(com_mat, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
             End If
-            Delet_record89(aco, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-            Delet_record89(aco, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            If aco <> "" Then
+                Delet_record89(aco, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                Delet_record89(aco, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+            End If
             If acp <> "" Then
                 Delet_record89(acp, "bnumber", now_number_bill115, "bkind", "شراء آجل")
                 Delet_record89(acp, "bnumber", now_number_bill115, "bkind", "شراء نقدي")

@@ -435,8 +435,10 @@ Partial Class Form115
                 End If
 
 
-                Delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "شراء آجل")
-                Delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                If opp_aco <> "" Then
+                    Delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "شراء آجل")
+                    Delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "شراء نقدي")
+                End If
 
                 If acount <> "" Then
                     Delet_record89(acount, "bnumber", now_number_bill115, "bkind", "شراء آجل")

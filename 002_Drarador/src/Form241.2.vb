@@ -202,8 +202,10 @@ Partial Public Class Form241
                     Call delet_record89(an, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
                 End If
 
-                Call delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
-                Call delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                If opp_aco <> "" Then
+                    Call delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+                    Call delet_record89(opp_aco, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                End If
                 If acount2 <> "" Then
                     Call delet_record89(acount2, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
                     Call delet_record89(acount2, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")

@@ -154,8 +154,10 @@ Partial Public Class Form241
                 Delet_record89(addi, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
             End If
 
-            Delet_record89(cust33, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
-            Delet_record89(cust33, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            If cust33 <> "" Then
+                Delet_record89(cust33, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
+                Delet_record89(cust33, "bnumber", now_number_bill115, "bkind", "مرتجع شراء آجل")
+            End If
 
             If cust22 <> "" Then
                 Delet_record89(cust22, "bnumber", now_number_bill115, "bkind", "مرتجع شراء نقدي")
