@@ -5,7 +5,8 @@ Imports System.Reflection
 ' invoice and order, the journal rows of a deleted invoice, the VAT of an edited VAT invoice (Form103), the customer
 ' typed in full in Form103 and the point of sale's default branch under the English interface. The company gets its
 ' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
-' options the screens read are set as the options screen (Form72) sets them.
+' options the screens read are set as the options screen (Form72) sets them. Issue 43: the VAT of a VAT invoice edited twice,
+' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -25,7 +26,7 @@ Public Class SalesFaultsTests
             Tool(card, "ToolStripButton7").PerformClick()
             card.Close()
         End If
-        For Each a In {"3401|مبيعات ب34|متاجرة|6", "3402|زبون ب34|ميزانية|7", "3404|صندوق ب34|ميزانية|8", "3405|ضريبة ب34|ميزانية|8"}
+        For Each a In {"3401|مبيعات ب34|متاجرة|6", "3402|زبون ب34|ميزانية|7", "3404|صندوق ب34|ميزانية|8", "3405|ضريبة ب34|ميزانية|8", "4301|تسليم ب43|متاجرة|6"}
             Dim p = a.Split("|"c)
             If Rows("select * from treetable where anumber = @p0", p(0)).Count = 0 Then
                 Dim tree = Open("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201"))
@@ -128,6 +129,22 @@ Public Class SalesFaultsTests
         Raise(customer, "OnLeave")
         Assert.Equal(Acc("3402"), Ctl(Of TextBox)(inv, "TextBox2").Text)
         Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' A VAT invoice (Form103) edited twice keeps only the last edit's VAT in the VAT account.
+    <Fact>
+    Public Sub AVatInvoiceEditedTwiceKeepsOnlyItsLastVat()
+        Dim inv = Invoice("1")
+        Ctl(Of ComboBox)(inv, "ComboBox21").SelectedIndex = 3
+        Line(inv, "B34S", "2")
+        Dim number = Save(inv)
+        For Each quantity In {"4", "3"}
+            BringBack(inv, number)
+            Line(inv, "B34S", quantity, 0)
+            Save(inv)
+        Next
+        Dim vat = Rows("select * from " & Modify_table(Modify_table(Modify_table(Acc("3405"))))).Where(Function(r) Val(r("bnumber")) = number).ToList()
+        Assert.Equal(Math.Round(30 - 30 / 1.15, 2), Math.Round(vat.Sum(Function(r) Val(r("credit"))), 2))
     End Sub
 
     ' The point of sale (Form67) with its default branch stored by its English name, as the invoice options offer it
