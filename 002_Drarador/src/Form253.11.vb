@@ -450,6 +450,7 @@ Partial Public Class form253
                 ' trea13 offers suggestions.
                 If kk2 = "0" Then
                     data_row2 = data_set2.Tables(0).Rows(kk2)
+                    TextBox2.Text = data_row2("acom")
                     ' The typed code is replaced with the account's trea11 value.
                     TextBox20.Text = data_row2("trea11")
                     ' trea3 sets the payment type: 0 leaves it free, 1 forces Cash and 2 forces
@@ -466,7 +467,7 @@ Partial Public Class form253
                     ToolStripComboBox3.Text = data_row2("trea14")
                     ' The invoice date goes to Prev as a yyyy/MM/dd string.
                     datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
-                    Prev(TextBox20.Text.Trim, datese22, ComboBox3.Text, now_orderz)
+                    Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
                     ComboBox6.Text = data_row2("trea1")
                     ListBox2.Visible = False
                 Else

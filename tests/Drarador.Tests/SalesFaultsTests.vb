@@ -147,6 +147,19 @@ Public Class SalesFaultsTests
         Assert.Equal(Math.Round(30 - 30 / 1.15, 2), Math.Round(vat.Sum(Function(r) Val(r("credit"))), 2))
     End Sub
 
+    ' A customer typed in full in form253 (the sales invoice of Form10's CheckBox11, bas750 "1") and left is kept, with no
+    ' message.
+    <Fact>
+    Public Sub ACustomerTypedInFullIsKeptInForm253()
+        bas750 = "1" : bas653 = "0" : bas785 = "0"
+        Dim inv = Open("form253", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Dim customer = Ctl(Of TextBox)(inv, "TextBox20")
+        customer.Text = Acc("3402")
+        Raise(customer, "OnLeave")
+        Assert.Equal(Acc("3402"), Ctl(Of TextBox)(inv, "TextBox2").Text)
+        Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
     ' The point of sale (Form67) with its default branch stored by its English name, as the invoice options offer it
     ' under the English interface: the branch boxes are filled and saving a bill does not close the screen.
     <Fact>
