@@ -4,6 +4,40 @@ Imports System.Data.SqlClient
 Partial Public Class form253
     Inherits Form
 
+    Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseUp
+        Try
+            DataGridView1.EndEdit()
+            Dim idx As Integer
+            Try
+                idx = DataGridView1.CurrentRow.Index.ToString
+                i_kode = DataGridView1.Rows(idx).Cells("Column1").Value.ToString
+            Catch ex As Exception
+                Exit Sub
+            End Try
+            ' The line's units go in ToolStripComboBox1; choosing the first one writes the price
+            ' levels into the menu items, as Form263 does.
+            ToolStripComboBox1.Items.Clear()
+            strsql11 = "select * from treetable1 where mnumber = @kode or trem10 = @kode or trem11 = @kode"
+            data_adapter11 = New SqlDataAdapter(strsql11, CSUD)
+            data_adapter11.SelectCommand.Parameters.AddWithValue("@kode", i_kode)
+            data_set11 = New DataSet
+            data_adapter11.Fill(data_set11)
+            kk11 = data_set11.Tables(0).Rows.Count - 1
+            If kk11 = "0" Then
+                data_row11 = data_set11.Tables(0).Rows(kk11)
+                name2 = Modify_table(data_row11("mcom"))
+                name2 = Modify_table(name2)
+                name2 = Modify_table(name2)
+                ToolStripComboBox1.Items.Add(data_row11("unite1"))
+                ToolStripComboBox1.Items.Add(data_row11("unite2"))
+                ToolStripComboBox1.Items.Add(data_row11("unite3"))
+                ToolStripComboBox1.Text = data_row11("unite1")
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4402")
+        End Try
+    End Sub
+
     Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
         Try
             Dim print2 As Decimal, print3 As Decimal, print4 As Decimal, print5 As Decimal, print6 As Decimal, print7 As Decimal
