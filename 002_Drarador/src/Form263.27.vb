@@ -7,7 +7,7 @@ Partial Public Class Form263
 
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
 
-        Dim bnumber, bnumber20, bnumber34, bnumber35, bnumber39, bnumber41, bnumber43, bnumber51, amo4 As String
+        Dim bnumber, bnumber20, bnumber34, bnumber35, bnumber39, bnumber41, bnumber43, bnumber44, bnumber51, amo4 As String
         Try
 
             ' In the demo edition, c_dem runs first. When tajw is then "d", the screen is locked
@@ -134,6 +134,10 @@ Partial Public Class Form263
                     bnumber20 = Modify_table(data_row89("bill9")) : bnumber20 = Modify_table(bnumber20) : bnumber20 = Modify_table(bnumber20)
                     ACC_VAT = Modify_table(data_row89("bill97")) : ACC_VAT = Modify_table(ACC_VAT) : ACC_VAT = Modify_table(ACC_VAT)
                     ACC_VAT11 = Modify_table(data_row89("bill151")) : ACC_VAT11 = Modify_table(ACC_VAT11) : ACC_VAT11 = Modify_table(ACC_VAT11)
+                    ' The goods-delivery account of a delivery order: bill43, else bas249, as the edit clears it.
+                    bnumber44 = data_row89("bill43")
+                    If bnumber44 = "" Then bnumber44 = bas249
+                    bnumber44 = Modify_table(bnumber44) : bnumber44 = Modify_table(bnumber44) : bnumber44 = Modify_table(bnumber44)
                 End If
                 ' Each invoice line clears its stock rows according to sum6: 1 and 6 alike, 4 with
                 ' its components, 5 with an account as well.
@@ -250,6 +254,11 @@ Partial Public Class Form263
                     Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
                     Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
                     Delet_record90(bnumber20, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                End If
+                If bnumber44 <> "" Then
+                    Delet_record90(bnumber44, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                    Delet_record90(bnumber44, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                    Delet_record90(bnumber44, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
                 End If
 
                 ' The acount column's account is cleared only while TextBox2 still holds a value.

@@ -160,6 +160,24 @@ Public Class SalesFaultsTests
         Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
     End Sub
 
+    ' A delivery-order sales invoice (Form263) brought back and deleted leaves no rows in the goods-delivery account
+    ' (bas249, as Form72 saves it).
+    <Fact>
+    Public Sub ADeletedDeliveryOrderLeavesNoGoodsDeliveryRows()
+        bas249 = Acc("4301")
+        Dim inv = Invoice("0")
+        Ctl(Of ComboBox)(inv, "ComboBox14").Text = "أمر تسليم"
+        Ctl(Of TextBox)(inv, "TextBox12").Text = "0933111222"
+        Line(inv, "B34S", "1")
+        Dim number = Save(inv)
+        Dim delivered = Function() Rows("select * from " & Modify_table(Modify_table(Modify_table(bas249)))).Where(Function(r) Val(r("bnumber")) = number).ToList()
+        Assert.True(delivered().Count > 0, String.Join(" // ", boxes.Texts))
+        BringBack(inv, number)
+        Tool(inv, "ToolStripButton3").PerformClick()
+        Application.DoEvents()
+        Assert.True(delivered().Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
     ' The point of sale (Form67) with its default branch stored by its English name, as the invoice options offer it
     ' under the English interface: the branch boxes are filled and saving a bill does not close the screen.
     <Fact>
