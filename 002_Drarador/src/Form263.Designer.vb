@@ -1121,7 +1121,6 @@ Partial Class Form263
         '
         'ComboBox1
         '
-        Me.ComboBox1.Items.AddRange(New Object() {"آجل", "نقدي", "بطاقة"})
         Me.ComboBox1.Location = New System.Drawing.Point(764, 316)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Items.AddRange(New Object() {"نقدي", "آجل", "بطاقة"})
