@@ -600,7 +600,7 @@ Partial Public Class Form67
             ' fractional settings are lost.
             diff = CInt(bas217)
 
-            strSQL21 = "select * from bill2 where bnumber = @bnumber and bill31 = 2 and bill40 = @bill40 and bname = @bname "
+            strSQL21 = "select * from bill2 where bnumber = @bnumber and bill31 = 1 and bill40 = @bill40 and bname = @bname "
 
             data_adapter21 = New SqlDataAdapter(strSQL21, CSUD)
 
@@ -1293,11 +1293,11 @@ Partial Public Class Form67
         ' range1, from bas217, is the height in mm of one text line in the item table.
         range1 = bas217
         ' Open tables are read from drarador47 and saved bills from bill2. For bill2 only rows with
-        ' bill31 = 2 are returned.
+        ' bill31 = 1 (as this screen saves them) are returned.
         If opeen_table = "open" Then
             strSQL21 = "select * from drarador47 where taa33 = @taa33 and taa24 = @taa24 and taa15 = @taa15 and taa25 = @taa25"
         Else
-            strSQL21 = "select * from bill2 where bnumber = @bnumber and bill80 = @bill80 and bill31 = 2 and bill40=@bill40 "
+            strSQL21 = "select * from bill2 where bnumber = @bnumber and bill80 = @bill80 and bill31 = 1 and bill40=@bill40 "
         End If
         data_adapter21 = New SqlDataAdapter(strSQL21, CSUD)
         If opeen_table = "open" Then
@@ -2129,7 +2129,7 @@ Partial Public Class Form67
             If opeen_table = "open" Then
                 sql = "select * from drarador47 where taa33 = @taa33 and taa24 = @taa24 and taa15 = @taa15 and taa25 = @taa25"
             Else
-                sql = "select * from bill2 where bnumber = @bnumber and bill80 = @bill80 and bill31 = 2 and bill40=@bill40 "
+                sql = "select * from bill2 where bnumber = @bnumber and bill80 = @bill80 and bill31 = 1 and bill40=@bill40 "
             End If
             Dim da As New SqlDataAdapter(sql, CSUD)
             If opeen_table = "open" Then
