@@ -568,7 +568,7 @@
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 33
-        Me.Label23.Text = "المستودع"
+        Me.Label23.Text = "الفرع"
         '
         'ComboBox3
         '
