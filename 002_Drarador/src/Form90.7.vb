@@ -305,7 +305,7 @@ Partial Public Class Form90
             Label10.Text = "00.00"
             Label11.Text = "00.00"
             Label12.Text = "00.00"
-            Label74.Text = user_name
+            Label78.Text = user_name
             DomainUpDown1.Text = "1"
             If ugeta = 0 Or demo = 1 Then
                 Label21.Enabled = False

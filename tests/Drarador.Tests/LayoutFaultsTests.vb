@@ -49,6 +49,34 @@ Public Class LayoutFaultsTests
         End Using
     End Sub
 
+    ' Instalments > instalment receipt (Form90): a new receipt records the logged-in user (Label78, bname of the
+    ' save), not the label's layout caption.
+    <Fact>
+    Public Sub AnInstalmentReceiptRecordsItsUser()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            If Count("select * from treetable where anumber = '4401'") = 0 Then
+                ProgramFixture.ClickMenu(f, "ButtonItem0201")
+                Dim a = Application.OpenForms.OfType(Of Form113)().Single()
+                a.ToolStripButton1.PerformClick()
+                a.TextBox1.Text = "4401" : a.TextBox2.Text = "B44 صندوق" : a.ComboBox1.SelectedIndex = 0
+                a.ToolStripButton2.PerformClick()
+                a.Close()
+            End If
+            Dim was = get_box
+            get_box = Text("select acom from treetable where anumber = '4401'")
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem4002")
+                Dim v = Application.OpenForms.OfType(Of Form90)().Single()
+                Assert.Equal(user_name, v.Label78.Text)
+            Finally
+                get_box = was
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
     Private Shared Function Count(sql As String) As Integer
         Dim ds As New DataSet
         Call New SqlClient.SqlDataAdapter(sql, CSUD).Fill(ds)
