@@ -270,7 +270,7 @@ Partial Class Form6
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(220, 33)
+        Me.Button10.Location = New System.Drawing.Point(8, 72)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 2
@@ -278,7 +278,7 @@ Partial Class Form6
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(326, 33)
+        Me.Button11.Location = New System.Drawing.Point(8, 46)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 3
@@ -286,7 +286,7 @@ Partial Class Form6
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(432, 33)
+        Me.Button12.Location = New System.Drawing.Point(8, 173)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 4
@@ -294,7 +294,7 @@ Partial Class Form6
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(538, 33)
+        Me.Button13.Location = New System.Drawing.Point(114, 173)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 5
@@ -302,7 +302,7 @@ Partial Class Form6
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(644, 33)
+        Me.Button14.Location = New System.Drawing.Point(220, 173)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 6
@@ -310,7 +310,7 @@ Partial Class Form6
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(750, 33)
+        Me.Button15.Location = New System.Drawing.Point(8, 176)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 7
@@ -318,7 +318,7 @@ Partial Class Form6
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(856, 33)
+        Me.Button16.Location = New System.Drawing.Point(114, 176)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 8
@@ -344,6 +344,7 @@ Partial Class Form6
         '
         Me.ProgressBar1.Location = New System.Drawing.Point(220, 65)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 11
         '
@@ -351,14 +352,14 @@ Partial Class Form6
         '
         Me.GroupBox9.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox9.TabIndex = 12
         Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(376, 65)
+        Me.Label75.Location = New System.Drawing.Point(260, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 13
@@ -366,7 +367,7 @@ Partial Class Form6
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(502, 65)
+        Me.Label77.Location = New System.Drawing.Point(8, 20)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 14
@@ -374,7 +375,7 @@ Partial Class Form6
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(628, 65)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 15
@@ -382,7 +383,7 @@ Partial Class Form6
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(754, 65)
+        Me.Button19.Location = New System.Drawing.Point(8, 46)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 16
@@ -391,22 +392,22 @@ Partial Class Form6
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(860, 65)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(860, 33)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 17
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(8, 97)
+        Me.Label207.Location = New System.Drawing.Point(8, 59)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 18
-        Me.Label207.Text = "إخفاء القائمة"
+        Me.Label207.Text = ""
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(134, 97)
+        Me.Label78.Location = New System.Drawing.Point(134, 59)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 19
@@ -414,24 +415,24 @@ Partial Class Form6
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(260, 97)
+        Me.Label79.Location = New System.Drawing.Point(260, 59)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 20
-        Me.Label79.Text = "إخفاء القائمة"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
         Me.GroupBox11.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox11.TabIndex = 21
         Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(386, 97)
+        Me.Label80.Location = New System.Drawing.Point(8, 20)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 22
@@ -439,7 +440,7 @@ Partial Class Form6
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(512, 97)
+        Me.Label81.Location = New System.Drawing.Point(260, 20)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 23
@@ -447,7 +448,7 @@ Partial Class Form6
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(638, 97)
+        Me.Button20.Location = New System.Drawing.Point(8, 46)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 24
@@ -455,7 +456,7 @@ Partial Class Form6
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(744, 97)
+        Me.Label82.Location = New System.Drawing.Point(134, 20)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 25
@@ -465,13 +466,14 @@ Partial Class Form6
         '
         Me.GroupBox12.Location = New System.Drawing.Point(8, 129)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.Visible = False
+        Me.GroupBox12.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox12.TabIndex = 26
         Me.GroupBox12.Text = "حساب غير موجود"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(214, 129)
+        Me.Label84.Location = New System.Drawing.Point(260, 20)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 27
@@ -479,7 +481,7 @@ Partial Class Form6
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(340, 129)
+        Me.Label85.Location = New System.Drawing.Point(8, 46)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 28
@@ -487,7 +489,7 @@ Partial Class Form6
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(466, 129)
+        Me.Label87.Location = New System.Drawing.Point(8, 20)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 29
@@ -495,7 +497,7 @@ Partial Class Form6
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(592, 129)
+        Me.Label86.Location = New System.Drawing.Point(134, 20)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 30
@@ -503,7 +505,7 @@ Partial Class Form6
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(718, 129)
+        Me.Button21.Location = New System.Drawing.Point(8, 72)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 31
@@ -511,7 +513,7 @@ Partial Class Form6
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(824, 129)
+        Me.Button22.Location = New System.Drawing.Point(114, 72)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 32
@@ -519,15 +521,15 @@ Partial Class Form6
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(8, 195)
+        Me.Label83.Location = New System.Drawing.Point(8, 46)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 33
-        Me.Label83.Text = "إخفاء القائمة"
+        Me.Label83.Text = ""
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(134, 195)
+        Me.CheckBox1.Location = New System.Drawing.Point(134, 86)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 34
@@ -535,7 +537,7 @@ Partial Class Form6
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(280, 195)
+        Me.Label11.Location = New System.Drawing.Point(280, 86)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 35
@@ -543,7 +545,7 @@ Partial Class Form6
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(406, 195)
+        Me.Label10.Location = New System.Drawing.Point(406, 86)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 36
@@ -551,7 +553,7 @@ Partial Class Form6
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(532, 195)
+        Me.Label9.Location = New System.Drawing.Point(532, 86)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 37
@@ -559,15 +561,15 @@ Partial Class Form6
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(658, 195)
+        Me.Label8.Location = New System.Drawing.Point(658, 86)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 38
-        Me.Label8.Text = "إخفاء القائمة"
+        Me.Label8.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(784, 195)
+        Me.Label7.Location = New System.Drawing.Point(784, 86)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 39
@@ -575,54 +577,54 @@ Partial Class Form6
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(8, 221)
+        Me.Label6.Location = New System.Drawing.Point(8, 112)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 40
-        Me.Label6.Text = "إخفاء القائمة"
+        Me.Label6.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(134, 221)
+        Me.Label5.Location = New System.Drawing.Point(134, 112)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 41
-        Me.Label5.Text = "إخفاء القائمة"
+        Me.Label5.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(260, 221)
+        Me.Label4.Location = New System.Drawing.Point(260, 112)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 42
-        Me.Label4.Text = "إخفاء القائمة"
+        Me.Label4.Text = ""
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(386, 221)
+        Me.Label3.Location = New System.Drawing.Point(386, 112)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 43
-        Me.Label3.Text = "إخفاء القائمة"
+        Me.Label3.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 247)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 138)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 44
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(774, 247)
+        Me.Label23.Location = New System.Drawing.Point(774, 138)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 45
-        Me.Label23.Text = "إخفاء القائمة"
+        Me.Label23.Text = ""
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 453)
+        Me.Label27.Location = New System.Drawing.Point(8, 344)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 46
@@ -630,7 +632,7 @@ Partial Class Form6
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(134, 453)
+        Me.Label26.Location = New System.Drawing.Point(134, 344)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 47
@@ -638,7 +640,7 @@ Partial Class Form6
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(260, 453)
+        Me.Label25.Location = New System.Drawing.Point(260, 344)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 48
@@ -646,7 +648,7 @@ Partial Class Form6
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(386, 453)
+        Me.Label24.Location = New System.Drawing.Point(386, 344)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 49
@@ -654,7 +656,7 @@ Partial Class Form6
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(512, 453)
+        Me.Label22.Location = New System.Drawing.Point(512, 344)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 50
@@ -662,7 +664,7 @@ Partial Class Form6
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(794, 697)
+        Me.ListBox2.Location = New System.Drawing.Point(730, 354)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 51
@@ -670,7 +672,7 @@ Partial Class Form6
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(638, 453)
+        Me.Label20.Location = New System.Drawing.Point(638, 344)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 52
@@ -716,7 +718,7 @@ Partial Class Form6
         Me.GroupBox2.Controls.Add(Me.Label21)
         Me.GroupBox2.Location = New System.Drawing.Point(562, 33)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, 48)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 338)
         Me.GroupBox2.TabIndex = 56
         Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
@@ -738,7 +740,7 @@ Partial Class Form6
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(668, 499)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 208)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
         Me.ListBox3.TabIndex = 57
@@ -746,14 +748,14 @@ Partial Class Form6
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(134, 479)
+        Me.ComboBox1.Location = New System.Drawing.Point(512, 59)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 58
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(290, 479)
+        Me.Label36.Location = New System.Drawing.Point(8, 150)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 59
@@ -761,7 +763,7 @@ Partial Class Form6
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(416, 479)
+        Me.Label35.Location = New System.Drawing.Point(260, 124)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 60
@@ -769,49 +771,49 @@ Partial Class Form6
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(542, 479)
+        Me.Label34.Location = New System.Drawing.Point(260, 98)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 61
-        Me.Label34.Text = "إخفاء القائمة"
+        Me.Label34.Text = ""
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(668, 479)
+        Me.TextBox5.Location = New System.Drawing.Point(134, 72)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 62
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(824, 479)
+        Me.Label33.Location = New System.Drawing.Point(134, 98)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 63
-        Me.Label33.Text = "إخفاء القائمة"
+        Me.Label33.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(8, 506)
+        Me.Label32.Location = New System.Drawing.Point(8, 98)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 64
-        Me.Label32.Text = "إخفاء القائمة"
+        Me.Label32.Text = ""
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(134, 506)
+        Me.TextBox6.Location = New System.Drawing.Point(134, 46)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 65
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(290, 506)
+        Me.Label31.Location = New System.Drawing.Point(8, 72)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 66
-        Me.Label31.Text = "إخفاء القائمة"
+        Me.Label31.Text = ""
         '
         'GroupBox3
         '
@@ -820,7 +822,7 @@ Partial Class Form6
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 209)
         Me.GroupBox3.TabIndex = 67
         Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
@@ -849,7 +851,7 @@ Partial Class Form6
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(416, 506)
+        Me.Label43.Location = New System.Drawing.Point(260, 147)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 68
@@ -857,7 +859,7 @@ Partial Class Form6
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(542, 506)
+        Me.Label42.Location = New System.Drawing.Point(134, 147)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 69
@@ -866,7 +868,7 @@ Partial Class Form6
         'Label37
         '
         Me.Label37.ContextMenuStrip = Me.ContextMenuStrip1
-        Me.Label37.Location = New System.Drawing.Point(668, 506)
+        Me.Label37.Location = New System.Drawing.Point(668, 370)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 70
@@ -874,7 +876,7 @@ Partial Class Form6
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(794, 506)
+        Me.Label1.Location = New System.Drawing.Point(794, 370)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 71
@@ -882,23 +884,23 @@ Partial Class Form6
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 532)
+        Me.Label2.Location = New System.Drawing.Point(8, 124)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 72
-        Me.Label2.Text = "إخفاء القائمة"
+        Me.Label2.Text = ""
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(134, 532)
+        Me.Label38.Location = New System.Drawing.Point(134, 124)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 73
-        Me.Label38.Text = "إخفاء القائمة"
+        Me.Label38.Text = ""
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(260, 532)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(260, 396)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 74
@@ -907,14 +909,14 @@ Partial Class Form6
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(416, 532)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(416, 396)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 75
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(572, 532)
+        Me.Label90.Location = New System.Drawing.Point(572, 396)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 76
@@ -922,7 +924,7 @@ Partial Class Form6
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(698, 532)
+        Me.TextBox8.Location = New System.Drawing.Point(698, 396)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 77
@@ -932,7 +934,7 @@ Partial Class Form6
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(306, 33)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 78
         Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
@@ -947,7 +949,7 @@ Partial Class Form6
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(854, 532)
+        Me.Button51.Location = New System.Drawing.Point(8, 52)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 79
@@ -955,7 +957,7 @@ Partial Class Form6
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(8, 564)
+        Me.Label218.Location = New System.Drawing.Point(8, 422)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 80
@@ -963,7 +965,7 @@ Partial Class Form6
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(134, 564)
+        Me.Label186.Location = New System.Drawing.Point(134, 422)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 81
@@ -971,7 +973,7 @@ Partial Class Form6
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(260, 564)
+        Me.Label185.Location = New System.Drawing.Point(260, 422)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 82
@@ -979,7 +981,7 @@ Partial Class Form6
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(386, 564)
+        Me.Label191.Location = New System.Drawing.Point(386, 422)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 83
@@ -987,14 +989,14 @@ Partial Class Form6
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(512, 564)
+        Me.ComboBox19.Location = New System.Drawing.Point(512, 422)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 84
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(668, 564)
+        Me.PictureBox1.Location = New System.Drawing.Point(776, 168)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox1.TabIndex = 85
@@ -1017,14 +1019,14 @@ Partial Class Form6
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(774, 564)
+        Me.ComboBox3.Location = New System.Drawing.Point(774, 422)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox3.TabIndex = 86
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(8, 650)
+        Me.Label88.Location = New System.Drawing.Point(8, 449)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 87
@@ -1080,7 +1082,7 @@ Partial Class Form6
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(134, 650)
+        Me.Label19.Location = New System.Drawing.Point(134, 449)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 89
@@ -1088,7 +1090,7 @@ Partial Class Form6
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(260, 650)
+        Me.Label89.Location = New System.Drawing.Point(260, 449)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 90
@@ -1096,7 +1098,7 @@ Partial Class Form6
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(386, 650)
+        Me.Label91.Location = New System.Drawing.Point(386, 449)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 91
@@ -1104,7 +1106,7 @@ Partial Class Form6
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(512, 650)
+        Me.Label92.Location = New System.Drawing.Point(512, 449)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 92
@@ -1112,21 +1114,21 @@ Partial Class Form6
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(638, 650)
+        Me.TextBox7.Location = New System.Drawing.Point(638, 449)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
         Me.TextBox7.TabIndex = 93
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(794, 650)
+        Me.ComboBox11.Location = New System.Drawing.Point(794, 449)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox11.TabIndex = 94
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(8, 677)
+        Me.Label93.Location = New System.Drawing.Point(8, 476)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 95
@@ -1134,7 +1136,7 @@ Partial Class Form6
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(134, 677)
+        Me.Label94.Location = New System.Drawing.Point(134, 476)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 96
@@ -1142,14 +1144,14 @@ Partial Class Form6
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(260, 677)
+        Me.TextBox9.Location = New System.Drawing.Point(260, 476)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
         Me.TextBox9.TabIndex = 97
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(416, 677)
+        Me.Label95.Location = New System.Drawing.Point(416, 476)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 98
@@ -1157,7 +1159,7 @@ Partial Class Form6
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(542, 677)
+        Me.Label17.Location = New System.Drawing.Point(542, 476)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 99
@@ -1165,7 +1167,7 @@ Partial Class Form6
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(668, 677)
+        Me.Label18.Location = New System.Drawing.Point(668, 476)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 100
@@ -1173,28 +1175,28 @@ Partial Class Form6
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(794, 677)
+        Me.TextBox3.Location = New System.Drawing.Point(794, 476)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 101
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(8, 703)
+        Me.TextBox2.Location = New System.Drawing.Point(8, 502)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 102
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(164, 703)
+        Me.TextBox1.Location = New System.Drawing.Point(164, 502)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 103
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(320, 703)
+        Me.Label16.Location = New System.Drawing.Point(320, 502)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 104
@@ -1202,7 +1204,7 @@ Partial Class Form6
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(446, 703)
+        Me.Label15.Location = New System.Drawing.Point(446, 502)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 105
@@ -1210,7 +1212,7 @@ Partial Class Form6
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(572, 703)
+        Me.Label14.Location = New System.Drawing.Point(572, 502)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 106
@@ -1218,7 +1220,7 @@ Partial Class Form6
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(698, 703)
+        Me.Label13.Location = New System.Drawing.Point(698, 502)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 107
@@ -1226,7 +1228,7 @@ Partial Class Form6
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(824, 703)
+        Me.Label12.Location = New System.Drawing.Point(824, 502)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 108
@@ -1234,7 +1236,7 @@ Partial Class Form6
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(8, 729)
+        Me.Label39.Location = New System.Drawing.Point(8, 147)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 109
@@ -1252,13 +1254,14 @@ Partial Class Form6
         '
         Me.GroupBox4.Location = New System.Drawing.Point(260, 729)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.Visible = False
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox4.TabIndex = 111
         Me.GroupBox4.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(466, 729)
+        Me.Label45.Location = New System.Drawing.Point(260, 20)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 112
@@ -1266,7 +1269,7 @@ Partial Class Form6
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(592, 729)
+        Me.Label46.Location = New System.Drawing.Point(8, 20)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 113
@@ -1274,7 +1277,7 @@ Partial Class Form6
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(718, 729)
+        Me.Label47.Location = New System.Drawing.Point(134, 20)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 114
@@ -1285,7 +1288,7 @@ Partial Class Form6
         Me.GroupBox5.Controls.Add(Me.Label50)
         Me.GroupBox5.Location = New System.Drawing.Point(428, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox5.TabIndex = 115
         Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
@@ -1300,7 +1303,7 @@ Partial Class Form6
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(844, 729)
+        Me.Label49.Location = New System.Drawing.Point(134, 46)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 116
@@ -1308,7 +1311,7 @@ Partial Class Form6
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(8, 795)
+        Me.Label51.Location = New System.Drawing.Point(8, 46)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 117
@@ -1408,6 +1411,7 @@ Partial Class Form6
         '
         Me.ListBox4.Location = New System.Drawing.Point(386, 821)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 129
         '
@@ -1415,6 +1419,7 @@ Partial Class Form6
         '
         Me.ListBox5.Location = New System.Drawing.Point(592, 821)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 130
         '
@@ -1422,14 +1427,14 @@ Partial Class Form6
         '
         Me.GroupBox8.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox8.TabIndex = 131
         Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(798, 821)
+        Me.Label48.Location = New System.Drawing.Point(8, 46)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 132
@@ -1437,7 +1442,7 @@ Partial Class Form6
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(8, 922)
+        Me.Label60.Location = New System.Drawing.Point(260, 20)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 133
@@ -1445,7 +1450,7 @@ Partial Class Form6
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(134, 922)
+        Me.Label61.Location = New System.Drawing.Point(8, 20)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 134
@@ -1453,7 +1458,7 @@ Partial Class Form6
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(260, 922)
+        Me.Label62.Location = New System.Drawing.Point(134, 20)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 135
@@ -1463,6 +1468,7 @@ Partial Class Form6
         '
         Me.ListBox6.Location = New System.Drawing.Point(386, 922)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 136
         '
@@ -1470,6 +1476,7 @@ Partial Class Form6
         '
         Me.ListBox7.Location = New System.Drawing.Point(592, 922)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 137
         '
@@ -1583,6 +1590,7 @@ Partial Class Form6
         '
         Me.ListBox8.Location = New System.Drawing.Point(386, 1049)
         Me.ListBox8.Name = "ListBox8"
+        Me.ListBox8.Visible = False
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
         Me.ListBox8.TabIndex = 150
         '
@@ -1604,7 +1612,7 @@ Partial Class Form6
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(804, 1049)
+        Me.Button3.Location = New System.Drawing.Point(8, 72)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 153
@@ -1612,7 +1620,7 @@ Partial Class Form6
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(8, 1150)
+        Me.Button4.Location = New System.Drawing.Point(114, 72)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 154
@@ -1653,13 +1661,13 @@ Partial Class Form6
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 530)
         Me.Controls.Add(Me.GroupBox9)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.ListBox3)
+        Me.GroupBox2.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox23)
         Me.Controls.Add(Me.GroupBox5)
@@ -1669,36 +1677,36 @@ Partial Class Form6
         Me.Controls.Add(Me.GroupBox10)
         Me.GroupBox6.Controls.Add(Me.Button8)
         Me.GroupBox6.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
+        Me.GroupBox5.Controls.Add(Me.Button10)
+        Me.GroupBox4.Controls.Add(Me.Button11)
+        Me.GroupBox3.Controls.Add(Me.Button12)
+        Me.GroupBox3.Controls.Add(Me.Button13)
+        Me.GroupBox3.Controls.Add(Me.Button14)
+        Me.GroupBox2.Controls.Add(Me.Button15)
+        Me.GroupBox2.Controls.Add(Me.Button16)
         Me.GroupBox1.Controls.Add(Me.Button17)
         Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label76)
-        Me.Controls.Add(Me.Button19)
+        Me.GroupBox9.Controls.Add(Me.Label75)
+        Me.GroupBox9.Controls.Add(Me.Label77)
+        Me.GroupBox9.Controls.Add(Me.Label76)
+        Me.GroupBox9.Controls.Add(Me.Button19)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
-        Me.Controls.Add(Me.Label80)
-        Me.Controls.Add(Me.Label81)
-        Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.Label82)
+        Me.GroupBox11.Controls.Add(Me.Label80)
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Controls.Add(Me.Button20)
+        Me.GroupBox11.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.GroupBox12)
-        Me.Controls.Add(Me.Label84)
-        Me.Controls.Add(Me.Label85)
-        Me.Controls.Add(Me.Label87)
-        Me.Controls.Add(Me.Label86)
-        Me.Controls.Add(Me.Button21)
-        Me.Controls.Add(Me.Button22)
-        Me.Controls.Add(Me.Label83)
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
+        Me.GroupBox12.Controls.Add(Me.Label87)
+        Me.GroupBox12.Controls.Add(Me.Label86)
+        Me.GroupBox12.Controls.Add(Me.Button21)
+        Me.GroupBox12.Controls.Add(Me.Button22)
+        Me.GroupBox2.Controls.Add(Me.Label83)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label10)
@@ -1720,25 +1728,25 @@ Partial Class Form6
         Me.GroupBox1.Controls.Add(Me.Label30)
         Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
-        Me.Controls.Add(Me.Label36)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label34)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.Label33)
-        Me.Controls.Add(Me.Label32)
-        Me.Controls.Add(Me.TextBox6)
-        Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.Label43)
-        Me.Controls.Add(Me.Label42)
+        Me.GroupBox2.Controls.Add(Me.Label36)
+        Me.GroupBox2.Controls.Add(Me.Label35)
+        Me.GroupBox2.Controls.Add(Me.Label34)
+        Me.GroupBox2.Controls.Add(Me.TextBox5)
+        Me.GroupBox2.Controls.Add(Me.Label33)
+        Me.GroupBox2.Controls.Add(Me.Label32)
+        Me.GroupBox2.Controls.Add(Me.TextBox6)
+        Me.GroupBox2.Controls.Add(Me.Label31)
+        Me.GroupBox3.Controls.Add(Me.Label43)
+        Me.GroupBox3.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label38)
+        Me.GroupBox2.Controls.Add(Me.Label2)
+        Me.GroupBox2.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.DateTimePicker2)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.TextBox8)
-        Me.Controls.Add(Me.Button51)
+        Me.GroupBox23.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label218)
         Me.Controls.Add(Me.Label186)
         Me.Controls.Add(Me.Label185)
@@ -1767,14 +1775,14 @@ Partial Class Form6
         Me.Controls.Add(Me.Label14)
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label12)
-        Me.Controls.Add(Me.Label39)
+        Me.GroupBox3.Controls.Add(Me.Label39)
         Me.GroupBox1.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.Label45)
-        Me.Controls.Add(Me.Label46)
-        Me.Controls.Add(Me.Label47)
-        Me.Controls.Add(Me.Label49)
-        Me.Controls.Add(Me.Label51)
+        Me.GroupBox4.Controls.Add(Me.Label45)
+        Me.GroupBox4.Controls.Add(Me.Label46)
+        Me.GroupBox4.Controls.Add(Me.Label47)
+        Me.GroupBox5.Controls.Add(Me.Label49)
+        Me.GroupBox5.Controls.Add(Me.Label51)
         Me.GroupBox6.Controls.Add(Me.Label52)
         Me.GroupBox6.Controls.Add(Me.Label53)
         Me.GroupBox6.Controls.Add(Me.Label54)
@@ -1786,10 +1794,10 @@ Partial Class Form6
         Me.GroupBox7.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
-        Me.Controls.Add(Me.Label48)
-        Me.Controls.Add(Me.Label60)
-        Me.Controls.Add(Me.Label61)
-        Me.Controls.Add(Me.Label62)
+        Me.GroupBox8.Controls.Add(Me.Label48)
+        Me.GroupBox8.Controls.Add(Me.Label60)
+        Me.GroupBox8.Controls.Add(Me.Label61)
+        Me.GroupBox8.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
         Me.GroupBox10.Controls.Add(Me.Label72)
@@ -1806,8 +1814,8 @@ Partial Class Form6
         Me.Controls.Add(Me.ListBox8)
         Me.GroupBox10.Controls.Add(Me.Button1)
         Me.GroupBox10.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button4)
+        Me.GroupBox8.Controls.Add(Me.Button3)
+        Me.GroupBox8.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
         Me.GroupBox7.Controls.Add(Me.Button6)
         Me.GroupBox7.Controls.Add(Me.Button7)
