@@ -246,7 +246,7 @@ Partial Class Form9
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(8, 8)
+        Me.Button15.Location = New System.Drawing.Point(214, 150)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 0
@@ -254,7 +254,7 @@ Partial Class Form9
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(114, 8)
+        Me.Button16.Location = New System.Drawing.Point(8, 251)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 1
@@ -280,6 +280,7 @@ Partial Class Form9
         '
         Me.ProgressBar1.Location = New System.Drawing.Point(432, 8)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 4
         '
@@ -287,14 +288,14 @@ Partial Class Form9
         '
         Me.GroupBox9.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox9.TabIndex = 5
         Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(588, 8)
+        Me.Label77.Location = New System.Drawing.Point(8, 20)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 6
@@ -302,7 +303,7 @@ Partial Class Form9
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(714, 8)
+        Me.Label75.Location = New System.Drawing.Point(134, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 7
@@ -310,7 +311,7 @@ Partial Class Form9
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(840, 8)
+        Me.Button19.Location = New System.Drawing.Point(8, 46)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 8
@@ -318,7 +319,7 @@ Partial Class Form9
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(8, 40)
+        Me.Label76.Location = New System.Drawing.Point(260, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 9
@@ -327,22 +328,22 @@ Partial Class Form9
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 40)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 8)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 10
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(260, 40)
+        Me.Label207.Location = New System.Drawing.Point(260, 8)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 11
-        Me.Label207.Text = "إخفاء القائمة"
+        Me.Label207.Text = ""
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(386, 40)
+        Me.Label78.Location = New System.Drawing.Point(386, 8)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 12
@@ -350,24 +351,24 @@ Partial Class Form9
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(512, 40)
+        Me.Label79.Location = New System.Drawing.Point(512, 8)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 13
-        Me.Label79.Text = "إخفاء القائمة"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
         Me.GroupBox11.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox11.TabIndex = 14
         Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(638, 40)
+        Me.Label80.Location = New System.Drawing.Point(8, 20)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 15
@@ -375,7 +376,7 @@ Partial Class Form9
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(764, 40)
+        Me.Label81.Location = New System.Drawing.Point(134, 20)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 16
@@ -383,7 +384,7 @@ Partial Class Form9
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(8, 66)
+        Me.Button20.Location = New System.Drawing.Point(8, 46)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 17
@@ -391,7 +392,7 @@ Partial Class Form9
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(114, 66)
+        Me.Label82.Location = New System.Drawing.Point(260, 20)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 18
@@ -401,14 +402,14 @@ Partial Class Form9
         '
         Me.GroupBox12.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox12.TabIndex = 19
         Me.GroupBox12.Text = "حساب غير معرف"
         Me.GroupBox12.Visible = False
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(240, 66)
+        Me.Label84.Location = New System.Drawing.Point(8, 20)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 20
@@ -416,7 +417,7 @@ Partial Class Form9
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(366, 66)
+        Me.Label85.Location = New System.Drawing.Point(134, 20)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 21
@@ -424,7 +425,7 @@ Partial Class Form9
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(492, 66)
+        Me.Label87.Location = New System.Drawing.Point(260, 20)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 22
@@ -432,7 +433,7 @@ Partial Class Form9
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(618, 66)
+        Me.Label86.Location = New System.Drawing.Point(8, 46)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 23
@@ -440,7 +441,7 @@ Partial Class Form9
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(744, 66)
+        Me.Button21.Location = New System.Drawing.Point(134, 46)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 24
@@ -448,7 +449,7 @@ Partial Class Form9
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(850, 66)
+        Me.Button22.Location = New System.Drawing.Point(240, 46)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 25
@@ -456,11 +457,11 @@ Partial Class Form9
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(8, 98)
+        Me.Label83.Location = New System.Drawing.Point(8, 46)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 26
-        Me.Label83.Text = "إخفاء القائمة"
+        Me.Label83.Text = ""
         '
         'GroupBox6
         '
@@ -556,6 +557,7 @@ Partial Class Form9
         '
         Me.ListBox4.Location = New System.Drawing.Point(386, 124)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 38
         '
@@ -563,6 +565,7 @@ Partial Class Form9
         '
         Me.ListBox5.Location = New System.Drawing.Point(592, 124)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 39
         '
@@ -570,6 +573,7 @@ Partial Class Form9
         '
         Me.ListBox6.Location = New System.Drawing.Point(8, 225)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 40
         '
@@ -577,14 +581,14 @@ Partial Class Form9
         '
         Me.GroupBox8.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox8.TabIndex = 41
         Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(214, 225)
+        Me.Label59.Location = New System.Drawing.Point(8, 20)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 42
@@ -592,7 +596,7 @@ Partial Class Form9
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(340, 225)
+        Me.Label60.Location = New System.Drawing.Point(134, 20)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 43
@@ -600,7 +604,7 @@ Partial Class Form9
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(466, 225)
+        Me.Label62.Location = New System.Drawing.Point(260, 20)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 44
@@ -608,7 +612,7 @@ Partial Class Form9
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(592, 225)
+        Me.Label61.Location = New System.Drawing.Point(8, 46)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 45
@@ -618,6 +622,7 @@ Partial Class Form9
         '
         Me.ListBox7.Location = New System.Drawing.Point(718, 225)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 46
         '
@@ -625,6 +630,7 @@ Partial Class Form9
         '
         Me.ListBox8.Location = New System.Drawing.Point(8, 326)
         Me.ListBox8.Name = "ListBox8"
+        Me.ListBox8.Visible = False
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
         Me.ListBox8.TabIndex = 47
         '
@@ -730,6 +736,7 @@ Partial Class Form9
         '
         Me.ListBox9.Location = New System.Drawing.Point(512, 427)
         Me.ListBox9.Name = "ListBox9"
+        Me.ListBox9.Visible = False
         Me.ListBox9.Size = New System.Drawing.Size(200, 95)
         Me.ListBox9.TabIndex = 59
         '
@@ -751,7 +758,7 @@ Partial Class Form9
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(8, 528)
+        Me.Button3.Location = New System.Drawing.Point(134, 46)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 62
@@ -759,7 +766,7 @@ Partial Class Form9
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(114, 528)
+        Me.Button4.Location = New System.Drawing.Point(240, 46)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 63
@@ -807,7 +814,7 @@ Partial Class Form9
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(750, 528)
+        Me.Button10.Location = New System.Drawing.Point(260, 46)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 69
@@ -815,7 +822,7 @@ Partial Class Form9
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(856, 528)
+        Me.Button11.Location = New System.Drawing.Point(8, 46)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 70
@@ -823,7 +830,7 @@ Partial Class Form9
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(8, 560)
+        Me.Button12.Location = New System.Drawing.Point(8, 173)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 71
@@ -831,7 +838,7 @@ Partial Class Form9
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(114, 560)
+        Me.Button13.Location = New System.Drawing.Point(114, 173)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 72
@@ -839,7 +846,7 @@ Partial Class Form9
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(220, 560)
+        Me.Button14.Location = New System.Drawing.Point(220, 173)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 73
@@ -849,14 +856,14 @@ Partial Class Form9
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(326, 560)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(326, 34)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 74
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(482, 560)
+        Me.Label90.Location = New System.Drawing.Point(482, 34)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 75
@@ -864,7 +871,7 @@ Partial Class Form9
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(608, 560)
+        Me.Label88.Location = New System.Drawing.Point(608, 34)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 76
@@ -872,7 +879,7 @@ Partial Class Form9
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(734, 560)
+        Me.TextBox8.Location = New System.Drawing.Point(734, 34)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 77
@@ -882,7 +889,7 @@ Partial Class Form9
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(562, 8)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 78
         Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
@@ -897,7 +904,7 @@ Partial Class Form9
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(8, 592)
+        Me.Button51.Location = New System.Drawing.Point(8, 52)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 79
@@ -905,7 +912,7 @@ Partial Class Form9
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(114, 592)
+        Me.Label218.Location = New System.Drawing.Point(114, 60)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 80
@@ -913,7 +920,7 @@ Partial Class Form9
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(240, 592)
+        Me.Label186.Location = New System.Drawing.Point(240, 60)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 81
@@ -921,7 +928,7 @@ Partial Class Form9
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(366, 592)
+        Me.Label185.Location = New System.Drawing.Point(366, 60)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 82
@@ -929,7 +936,7 @@ Partial Class Form9
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(492, 592)
+        Me.Label191.Location = New System.Drawing.Point(492, 60)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 83
@@ -937,7 +944,7 @@ Partial Class Form9
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(618, 592)
+        Me.Label89.Location = New System.Drawing.Point(618, 60)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 84
@@ -945,7 +952,7 @@ Partial Class Form9
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(744, 592)
+        Me.Label91.Location = New System.Drawing.Point(744, 60)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 85
@@ -953,14 +960,14 @@ Partial Class Form9
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(8, 624)
+        Me.ComboBox19.Location = New System.Drawing.Point(8, 86)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 86
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(164, 624)
+        Me.Label92.Location = New System.Drawing.Point(164, 86)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 87
@@ -968,7 +975,7 @@ Partial Class Form9
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(290, 624)
+        Me.Label19.Location = New System.Drawing.Point(290, 86)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 88
@@ -976,7 +983,7 @@ Partial Class Form9
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(416, 624)
+        Me.Label64.Location = New System.Drawing.Point(416, 86)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 89
@@ -984,7 +991,7 @@ Partial Class Form9
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(542, 624)
+        Me.Label93.Location = New System.Drawing.Point(542, 86)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 90
@@ -992,14 +999,14 @@ Partial Class Form9
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(668, 624)
+        Me.ComboBox3.Location = New System.Drawing.Point(668, 86)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox3.TabIndex = 91
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(824, 624)
+        Me.Label94.Location = New System.Drawing.Point(824, 86)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 92
@@ -1007,7 +1014,7 @@ Partial Class Form9
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 651)
+        Me.Label17.Location = New System.Drawing.Point(8, 113)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 93
@@ -1015,7 +1022,7 @@ Partial Class Form9
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 651)
+        Me.Label18.Location = New System.Drawing.Point(134, 113)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 94
@@ -1023,28 +1030,28 @@ Partial Class Form9
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(260, 651)
+        Me.TextBox3.Location = New System.Drawing.Point(260, 113)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 95
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(416, 651)
+        Me.TextBox2.Location = New System.Drawing.Point(416, 113)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 96
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(572, 651)
+        Me.TextBox1.Location = New System.Drawing.Point(572, 113)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 97
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(728, 651)
+        Me.Label15.Location = New System.Drawing.Point(728, 113)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 98
@@ -1052,7 +1059,7 @@ Partial Class Form9
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(854, 651)
+        Me.Label14.Location = New System.Drawing.Point(854, 113)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 99
@@ -1060,7 +1067,7 @@ Partial Class Form9
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(8, 677)
+        Me.Label13.Location = New System.Drawing.Point(8, 139)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 100
@@ -1068,7 +1075,7 @@ Partial Class Form9
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(134, 677)
+        Me.Label12.Location = New System.Drawing.Point(134, 139)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 101
@@ -1076,7 +1083,7 @@ Partial Class Form9
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(260, 677)
+        Me.Label11.Location = New System.Drawing.Point(260, 139)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 102
@@ -1084,7 +1091,7 @@ Partial Class Form9
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(386, 677)
+        Me.Label10.Location = New System.Drawing.Point(386, 139)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 103
@@ -1092,7 +1099,7 @@ Partial Class Form9
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(512, 677)
+        Me.Label9.Location = New System.Drawing.Point(512, 139)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 104
@@ -1100,15 +1107,15 @@ Partial Class Form9
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(638, 677)
+        Me.Label8.Location = New System.Drawing.Point(638, 139)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 105
-        Me.Label8.Text = "إخفاء القائمة"
+        Me.Label8.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(764, 677)
+        Me.Label7.Location = New System.Drawing.Point(764, 139)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 106
@@ -1116,46 +1123,46 @@ Partial Class Form9
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(8, 703)
+        Me.Label6.Location = New System.Drawing.Point(8, 165)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 107
-        Me.Label6.Text = "إخفاء القائمة"
+        Me.Label6.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(134, 703)
+        Me.Label5.Location = New System.Drawing.Point(134, 165)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 108
-        Me.Label5.Text = "إخفاء القائمة"
+        Me.Label5.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(260, 703)
+        Me.Label4.Location = New System.Drawing.Point(260, 165)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 109
-        Me.Label4.Text = "إخفاء القائمة"
+        Me.Label4.Text = ""
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(386, 703)
+        Me.Label3.Location = New System.Drawing.Point(386, 165)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 110
-        Me.Label3.Text = "إخفاء القائمة"
+        Me.Label3.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 729)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 191)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 111
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(774, 729)
+        Me.Label20.Location = New System.Drawing.Point(774, 191)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 112
@@ -1163,7 +1170,7 @@ Partial Class Form9
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 935)
+        Me.Label21.Location = New System.Drawing.Point(8, 397)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 113
@@ -1171,15 +1178,15 @@ Partial Class Form9
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(134, 935)
+        Me.Label23.Location = New System.Drawing.Point(134, 397)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 114
-        Me.Label23.Text = "إخفاء القائمة"
+        Me.Label23.Text = ""
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(260, 935)
+        Me.Label24.Location = New System.Drawing.Point(260, 397)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 115
@@ -1187,7 +1194,7 @@ Partial Class Form9
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(386, 935)
+        Me.Label25.Location = New System.Drawing.Point(386, 397)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 116
@@ -1195,7 +1202,7 @@ Partial Class Form9
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(512, 935)
+        Me.Label26.Location = New System.Drawing.Point(512, 397)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 117
@@ -1203,7 +1210,7 @@ Partial Class Form9
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(638, 935)
+        Me.Label27.Location = New System.Drawing.Point(638, 397)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 118
@@ -1211,7 +1218,7 @@ Partial Class Form9
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(260, 671)
+        Me.ListBox2.Location = New System.Drawing.Point(260, -9)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 119
@@ -1256,7 +1263,7 @@ Partial Class Form9
         Me.GroupBox2.Controls.Add(Me.TextBox4)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 287)
         Me.GroupBox2.TabIndex = 123
         Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
@@ -1270,21 +1277,21 @@ Partial Class Form9
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(134, 961)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 150)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
         Me.ListBox3.TabIndex = 124
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(340, 961)
+        Me.ComboBox1.Location = New System.Drawing.Point(340, 423)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 125
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(496, 961)
+        Me.Label38.Location = New System.Drawing.Point(134, 46)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 126
@@ -1292,7 +1299,7 @@ Partial Class Form9
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(622, 961)
+        Me.Label39.Location = New System.Drawing.Point(260, 46)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 127
@@ -1300,53 +1307,53 @@ Partial Class Form9
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(748, 961)
+        Me.Label40.Location = New System.Drawing.Point(8, 72)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 128
-        Me.Label40.Text = "إخفاء القائمة"
+        Me.Label40.Text = ""
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(8, 1062)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 124)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 129
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(164, 1062)
+        Me.Label41.Location = New System.Drawing.Point(134, 72)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 130
-        Me.Label41.Text = "إخفاء القائمة"
+        Me.Label41.Text = ""
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(290, 1062)
+        Me.Label42.Location = New System.Drawing.Point(260, 72)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 131
-        Me.Label42.Text = "إخفاء القائمة"
+        Me.Label42.Text = ""
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(416, 1062)
+        Me.TextBox6.Location = New System.Drawing.Point(164, 124)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 132
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(572, 1062)
+        Me.Label43.Location = New System.Drawing.Point(8, 98)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 133
-        Me.Label43.Text = "إخفاء القائمة"
+        Me.Label43.Text = ""
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(698, 1062)
+        Me.Label44.Location = New System.Drawing.Point(698, 450)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
@@ -1359,7 +1366,7 @@ Partial Class Form9
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(180, 8)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 209)
         Me.GroupBox3.TabIndex = 135
         Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
@@ -1388,7 +1395,7 @@ Partial Class Form9
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(824, 1062)
+        Me.Label45.Location = New System.Drawing.Point(8, 147)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 136
@@ -1396,7 +1403,7 @@ Partial Class Form9
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(8, 1088)
+        Me.Label47.Location = New System.Drawing.Point(134, 147)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 137
@@ -1453,7 +1460,7 @@ Partial Class Form9
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(134, 1088)
+        Me.Label48.Location = New System.Drawing.Point(134, 476)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 138
@@ -1461,7 +1468,7 @@ Partial Class Form9
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(260, 1088)
+        Me.Label16.Location = New System.Drawing.Point(260, 476)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 139
@@ -1477,22 +1484,22 @@ Partial Class Form9
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(512, 1088)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(512, 476)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 141
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(668, 1088)
+        Me.Label2.Location = New System.Drawing.Point(134, 98)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 142
-        Me.Label2.Text = "إخفاء القائمة"
+        Me.Label2.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(794, 1088)
+        Me.Label22.Location = New System.Drawing.Point(794, 476)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 143
@@ -1500,15 +1507,15 @@ Partial Class Form9
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 1114)
+        Me.Label28.Location = New System.Drawing.Point(260, 98)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 144
-        Me.Label28.Text = "إخفاء القائمة"
+        Me.Label28.Text = ""
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(134, 1114)
+        Me.Label29.Location = New System.Drawing.Point(260, 147)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 145
@@ -1518,13 +1525,14 @@ Partial Class Form9
         '
         Me.GroupBox4.Location = New System.Drawing.Point(260, 1114)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.Visible = False
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox4.TabIndex = 146
         Me.GroupBox4.Text = ""
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(466, 1114)
+        Me.Label31.Location = New System.Drawing.Point(8, 20)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 147
@@ -1532,7 +1540,7 @@ Partial Class Form9
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(592, 1114)
+        Me.Label32.Location = New System.Drawing.Point(134, 20)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 148
@@ -1540,7 +1548,7 @@ Partial Class Form9
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(718, 1114)
+        Me.Label33.Location = New System.Drawing.Point(260, 20)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 149
@@ -1551,7 +1559,7 @@ Partial Class Form9
         Me.GroupBox5.Controls.Add(Me.Label50)
         Me.GroupBox5.Location = New System.Drawing.Point(478, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox5.TabIndex = 150
         Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
@@ -1566,7 +1574,7 @@ Partial Class Form9
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(844, 1114)
+        Me.Label34.Location = New System.Drawing.Point(8, 46)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 151
@@ -1574,7 +1582,7 @@ Partial Class Form9
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(8, 1180)
+        Me.Label49.Location = New System.Drawing.Point(134, 46)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 152
@@ -1588,7 +1596,7 @@ Partial Class Form9
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 504)
         Me.Controls.Add(Me.GroupBox9)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.GroupBox12)
@@ -1602,30 +1610,30 @@ Partial Class Form9
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox5)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
+        Me.GroupBox2.Controls.Add(Me.Button15)
+        Me.GroupBox2.Controls.Add(Me.Button16)
         Me.GroupBox1.Controls.Add(Me.Button17)
         Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
-        Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Button19)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox9.Controls.Add(Me.Label77)
+        Me.GroupBox9.Controls.Add(Me.Label75)
+        Me.GroupBox9.Controls.Add(Me.Button19)
+        Me.GroupBox9.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
-        Me.Controls.Add(Me.Label80)
-        Me.Controls.Add(Me.Label81)
-        Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.Label82)
-        Me.Controls.Add(Me.Label84)
-        Me.Controls.Add(Me.Label85)
-        Me.Controls.Add(Me.Label87)
-        Me.Controls.Add(Me.Label86)
-        Me.Controls.Add(Me.Button21)
-        Me.Controls.Add(Me.Button22)
-        Me.Controls.Add(Me.Label83)
+        Me.GroupBox11.Controls.Add(Me.Label80)
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Controls.Add(Me.Button20)
+        Me.GroupBox11.Controls.Add(Me.Label82)
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
+        Me.GroupBox12.Controls.Add(Me.Label87)
+        Me.GroupBox12.Controls.Add(Me.Label86)
+        Me.GroupBox12.Controls.Add(Me.Button21)
+        Me.GroupBox12.Controls.Add(Me.Button22)
+        Me.GroupBox2.Controls.Add(Me.Label83)
         Me.GroupBox6.Controls.Add(Me.Label30)
         Me.GroupBox6.Controls.Add(Me.Label51)
         Me.GroupBox6.Controls.Add(Me.Label52)
@@ -1638,10 +1646,10 @@ Partial Class Form9
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
-        Me.Controls.Add(Me.Label59)
-        Me.Controls.Add(Me.Label60)
-        Me.Controls.Add(Me.Label62)
-        Me.Controls.Add(Me.Label61)
+        Me.GroupBox8.Controls.Add(Me.Label59)
+        Me.GroupBox8.Controls.Add(Me.Label60)
+        Me.GroupBox8.Controls.Add(Me.Label62)
+        Me.GroupBox8.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.ListBox8)
         Me.GroupBox10.Controls.Add(Me.Label72)
@@ -1657,23 +1665,23 @@ Partial Class Form9
         Me.Controls.Add(Me.ListBox9)
         Me.GroupBox10.Controls.Add(Me.Button1)
         Me.GroupBox10.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button4)
+        Me.GroupBox8.Controls.Add(Me.Button3)
+        Me.GroupBox8.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
         Me.GroupBox7.Controls.Add(Me.Button6)
         Me.GroupBox7.Controls.Add(Me.Button7)
         Me.GroupBox6.Controls.Add(Me.Button8)
         Me.GroupBox6.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
+        Me.GroupBox5.Controls.Add(Me.Button10)
+        Me.GroupBox4.Controls.Add(Me.Button11)
+        Me.GroupBox3.Controls.Add(Me.Button12)
+        Me.GroupBox3.Controls.Add(Me.Button13)
+        Me.GroupBox3.Controls.Add(Me.Button14)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.Label88)
         Me.Controls.Add(Me.TextBox8)
-        Me.Controls.Add(Me.Button51)
+        Me.GroupBox23.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label218)
         Me.Controls.Add(Me.Label186)
         Me.Controls.Add(Me.Label185)
@@ -1715,33 +1723,33 @@ Partial Class Form9
         Me.Controls.Add(Me.Label27)
         Me.GroupBox1.Controls.Add(Me.Label35)
         Me.GroupBox1.Controls.Add(Me.Label36)
-        Me.Controls.Add(Me.ListBox3)
+        Me.GroupBox2.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
-        Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.Label41)
-        Me.Controls.Add(Me.Label42)
-        Me.Controls.Add(Me.TextBox6)
-        Me.Controls.Add(Me.Label43)
+        Me.GroupBox2.Controls.Add(Me.Label38)
+        Me.GroupBox2.Controls.Add(Me.Label39)
+        Me.GroupBox2.Controls.Add(Me.Label40)
+        Me.GroupBox2.Controls.Add(Me.TextBox5)
+        Me.GroupBox2.Controls.Add(Me.Label41)
+        Me.GroupBox2.Controls.Add(Me.Label42)
+        Me.GroupBox2.Controls.Add(Me.TextBox6)
+        Me.GroupBox2.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label44)
-        Me.Controls.Add(Me.Label45)
-        Me.Controls.Add(Me.Label47)
+        Me.GroupBox3.Controls.Add(Me.Label45)
+        Me.GroupBox3.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label16)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker2)
-        Me.Controls.Add(Me.Label2)
+        Me.GroupBox2.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label28)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox2.Controls.Add(Me.Label28)
+        Me.GroupBox3.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.Label32)
-        Me.Controls.Add(Me.Label33)
-        Me.Controls.Add(Me.Label34)
-        Me.Controls.Add(Me.Label49)
+        Me.GroupBox4.Controls.Add(Me.Label31)
+        Me.GroupBox4.Controls.Add(Me.Label32)
+        Me.GroupBox4.Controls.Add(Me.Label33)
+        Me.GroupBox5.Controls.Add(Me.Label34)
+        Me.GroupBox5.Controls.Add(Me.Label49)
         Me.Menu = Me.MainMenu1
         Me.Name = "Form9"
         Me.Text = "سند يومية"
