@@ -220,7 +220,7 @@ Partial Class Form14
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(134, 8)
+        Me.Label75.Location = New System.Drawing.Point(8, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 1
@@ -228,7 +228,7 @@ Partial Class Form14
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(260, 8)
+        Me.Button19.Location = New System.Drawing.Point(260, 20)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 2
@@ -236,7 +236,7 @@ Partial Class Form14
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(366, 8)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 3
@@ -256,7 +256,7 @@ Partial Class Form14
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 5
-        Me.Label207.Text = "إخفاء القائمة"
+        Me.Label207.Text = ""
         '
         'Label78
         '
@@ -268,24 +268,24 @@ Partial Class Form14
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(8, 40)
+        Me.Label79.Location = New System.Drawing.Point(8, 34)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 7
-        Me.Label79.Text = "إخفاء القائمة"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox11.TabIndex = 8
         Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(134, 40)
+        Me.Label80.Location = New System.Drawing.Point(134, 34)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 9
@@ -293,7 +293,7 @@ Partial Class Form14
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(260, 40)
+        Me.Label81.Location = New System.Drawing.Point(8, 20)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 10
@@ -301,7 +301,7 @@ Partial Class Form14
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(386, 40)
+        Me.Button20.Location = New System.Drawing.Point(260, 20)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 11
@@ -309,7 +309,7 @@ Partial Class Form14
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(492, 40)
+        Me.Label82.Location = New System.Drawing.Point(134, 20)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 12
@@ -319,13 +319,14 @@ Partial Class Form14
         '
         Me.GroupBox12.Location = New System.Drawing.Point(618, 40)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.Visible = False
+        Me.GroupBox12.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox12.TabIndex = 13
         Me.GroupBox12.Text = "حساب غير معرف"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(824, 40)
+        Me.Label84.Location = New System.Drawing.Point(8, 20)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 14
@@ -333,7 +334,7 @@ Partial Class Form14
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(8, 106)
+        Me.Label85.Location = New System.Drawing.Point(134, 20)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 15
@@ -341,7 +342,7 @@ Partial Class Form14
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(134, 106)
+        Me.Label87.Location = New System.Drawing.Point(134, 60)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 16
@@ -349,7 +350,7 @@ Partial Class Form14
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(260, 106)
+        Me.Label86.Location = New System.Drawing.Point(260, 20)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 17
@@ -357,7 +358,7 @@ Partial Class Form14
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(386, 106)
+        Me.Button21.Location = New System.Drawing.Point(8, 46)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 18
@@ -365,7 +366,7 @@ Partial Class Form14
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(492, 106)
+        Me.Button22.Location = New System.Drawing.Point(114, 46)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 19
@@ -373,24 +374,24 @@ Partial Class Form14
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(598, 106)
+        Me.Label83.Location = New System.Drawing.Point(8, 46)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 20
-        Me.Label83.Text = "إخفاء القائمة"
+        Me.Label83.Text = ""
         '
         'DateTimePicker1
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 106)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 60)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 21
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(8, 138)
+        Me.Label90.Location = New System.Drawing.Point(8, 86)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 22
@@ -401,7 +402,7 @@ Partial Class Form14
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 23
         Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
@@ -416,7 +417,7 @@ Partial Class Form14
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(134, 138)
+        Me.Button51.Location = New System.Drawing.Point(8, 52)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 24
@@ -424,7 +425,7 @@ Partial Class Form14
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(240, 138)
+        Me.Label218.Location = New System.Drawing.Point(240, 86)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 25
@@ -432,7 +433,7 @@ Partial Class Form14
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(366, 138)
+        Me.Label186.Location = New System.Drawing.Point(366, 86)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 26
@@ -440,7 +441,7 @@ Partial Class Form14
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(492, 138)
+        Me.Label185.Location = New System.Drawing.Point(492, 86)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 27
@@ -448,7 +449,7 @@ Partial Class Form14
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(618, 138)
+        Me.Label191.Location = New System.Drawing.Point(618, 86)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 28
@@ -456,21 +457,21 @@ Partial Class Form14
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(744, 138)
+        Me.ComboBox19.Location = New System.Drawing.Point(744, 86)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 29
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 170)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 113)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 30
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(164, 170)
+        Me.Label27.Location = New System.Drawing.Point(164, 113)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 31
@@ -478,7 +479,7 @@ Partial Class Form14
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(290, 170)
+        Me.Label26.Location = New System.Drawing.Point(290, 113)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 32
@@ -486,7 +487,7 @@ Partial Class Form14
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(416, 170)
+        Me.Label25.Location = New System.Drawing.Point(416, 113)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 33
@@ -494,7 +495,7 @@ Partial Class Form14
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(542, 170)
+        Me.Label24.Location = New System.Drawing.Point(542, 113)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 34
@@ -502,15 +503,15 @@ Partial Class Form14
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(668, 170)
+        Me.Label23.Location = New System.Drawing.Point(668, 113)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 35
-        Me.Label23.Text = "إخفاء القائمة"
+        Me.Label23.Text = ""
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(794, 170)
+        Me.Label20.Location = New System.Drawing.Point(794, 113)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 36
@@ -518,7 +519,7 @@ Partial Class Form14
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 196)
+        Me.Label21.Location = New System.Drawing.Point(8, 139)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 37
@@ -526,7 +527,7 @@ Partial Class Form14
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(134, 196)
+        Me.Label17.Location = New System.Drawing.Point(134, 139)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 38
@@ -534,7 +535,7 @@ Partial Class Form14
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(260, 196)
+        Me.Label18.Location = New System.Drawing.Point(260, 139)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 39
@@ -542,29 +543,29 @@ Partial Class Form14
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(386, 196)
+        Me.Label19.Location = New System.Drawing.Point(386, 139)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 40
-        Me.Label19.Text = "إخفاء القائمة"
+        Me.Label19.Text = ""
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(512, 196)
+        Me.TextBox3.Location = New System.Drawing.Point(512, 139)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 41
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(668, 196)
+        Me.TextBox2.Location = New System.Drawing.Point(668, 139)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 42
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(824, 196)
+        Me.Label16.Location = New System.Drawing.Point(824, 139)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 43
@@ -572,7 +573,7 @@ Partial Class Form14
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(8, 222)
+        Me.Label15.Location = New System.Drawing.Point(8, 165)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 44
@@ -580,7 +581,7 @@ Partial Class Form14
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(134, 222)
+        Me.Label14.Location = New System.Drawing.Point(134, 165)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 45
@@ -588,7 +589,7 @@ Partial Class Form14
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(260, 222)
+        Me.Label13.Location = New System.Drawing.Point(260, 165)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 46
@@ -596,7 +597,7 @@ Partial Class Form14
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(386, 222)
+        Me.Label12.Location = New System.Drawing.Point(386, 165)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 47
@@ -604,7 +605,7 @@ Partial Class Form14
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(512, 222)
+        Me.Label11.Location = New System.Drawing.Point(512, 165)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 48
@@ -612,7 +613,7 @@ Partial Class Form14
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(638, 222)
+        Me.Label10.Location = New System.Drawing.Point(638, 165)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 49
@@ -620,7 +621,7 @@ Partial Class Form14
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(764, 222)
+        Me.Label9.Location = New System.Drawing.Point(764, 165)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 50
@@ -628,15 +629,15 @@ Partial Class Form14
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(8, 248)
+        Me.Label8.Location = New System.Drawing.Point(8, 191)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 51
-        Me.Label8.Text = "إخفاء القائمة"
+        Me.Label8.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(134, 248)
+        Me.Label7.Location = New System.Drawing.Point(134, 191)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 52
@@ -644,46 +645,46 @@ Partial Class Form14
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(260, 248)
+        Me.Label6.Location = New System.Drawing.Point(260, 191)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 53
-        Me.Label6.Text = "إخفاء القائمة"
+        Me.Label6.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(386, 248)
+        Me.Label5.Location = New System.Drawing.Point(386, 191)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 54
-        Me.Label5.Text = "إخفاء القائمة"
+        Me.Label5.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(512, 248)
+        Me.Label4.Location = New System.Drawing.Point(512, 191)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 55
-        Me.Label4.Text = "إخفاء القائمة"
+        Me.Label4.Text = ""
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(638, 248)
+        Me.Label3.Location = New System.Drawing.Point(638, 191)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 56
-        Me.Label3.Text = "إخفاء القائمة"
+        Me.Label3.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 274)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 217)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 57
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(512, 216)
+        Me.ListBox2.Location = New System.Drawing.Point(512, 159)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 58
@@ -729,7 +730,7 @@ Partial Class Form14
         Me.GroupBox2.Controls.Add(Me.TextBox6)
         Me.GroupBox2.Location = New System.Drawing.Point(478, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 338)
         Me.GroupBox2.TabIndex = 62
         Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
@@ -750,7 +751,7 @@ Partial Class Form14
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(668, 500)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 150)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
         Me.ListBox3.TabIndex = 63
@@ -758,14 +759,14 @@ Partial Class Form14
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(134, 480)
+        Me.ComboBox1.Location = New System.Drawing.Point(134, 423)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 64
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(290, 480)
+        Me.Label36.Location = New System.Drawing.Point(134, 46)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 65
@@ -773,7 +774,7 @@ Partial Class Form14
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(416, 480)
+        Me.Label35.Location = New System.Drawing.Point(260, 46)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 66
@@ -781,42 +782,42 @@ Partial Class Form14
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(542, 480)
+        Me.Label31.Location = New System.Drawing.Point(8, 72)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 67
-        Me.Label31.Text = "إخفاء القائمة"
+        Me.Label31.Text = ""
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(668, 480)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 124)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 68
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(824, 480)
+        Me.Label32.Location = New System.Drawing.Point(134, 72)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 69
-        Me.Label32.Text = "إخفاء القائمة"
+        Me.Label32.Text = ""
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(8, 507)
+        Me.Label37.Location = New System.Drawing.Point(260, 72)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 70
-        Me.Label37.Text = "إخفاء القائمة"
+        Me.Label37.Text = ""
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(134, 507)
+        Me.Label38.Location = New System.Drawing.Point(8, 98)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 71
-        Me.Label38.Text = "إخفاء القائمة"
+        Me.Label38.Text = ""
         '
         'GroupBox3
         '
@@ -825,7 +826,7 @@ Partial Class Form14
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 209)
         Me.GroupBox3.TabIndex = 72
         Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
@@ -854,7 +855,7 @@ Partial Class Form14
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(260, 507)
+        Me.Label43.Location = New System.Drawing.Point(8, 147)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 73
@@ -862,7 +863,7 @@ Partial Class Form14
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(386, 507)
+        Me.Label42.Location = New System.Drawing.Point(134, 147)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 74
@@ -914,7 +915,7 @@ Partial Class Form14
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(512, 507)
+        Me.Label40.Location = New System.Drawing.Point(512, 423)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 75
@@ -922,7 +923,7 @@ Partial Class Form14
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(638, 507)
+        Me.Label44.Location = New System.Drawing.Point(638, 423)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 76
@@ -938,22 +939,22 @@ Partial Class Form14
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 533)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 450)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 78
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(164, 533)
+        Me.Label2.Location = New System.Drawing.Point(134, 98)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 79
-        Me.Label2.Text = "إخفاء القائمة"
+        Me.Label2.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(290, 533)
+        Me.Label22.Location = New System.Drawing.Point(8, 308)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 80
@@ -961,15 +962,15 @@ Partial Class Form14
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(416, 533)
+        Me.Label33.Location = New System.Drawing.Point(260, 98)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 81
-        Me.Label33.Text = "إخفاء القائمة"
+        Me.Label33.Text = ""
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(542, 533)
+        Me.Label34.Location = New System.Drawing.Point(260, 147)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 82
@@ -979,13 +980,14 @@ Partial Class Form14
         '
         Me.GroupBox4.Location = New System.Drawing.Point(668, 533)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.Visible = False
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox4.TabIndex = 83
         Me.GroupBox4.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(8, 599)
+        Me.Label45.Location = New System.Drawing.Point(8, 20)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 84
@@ -993,7 +995,7 @@ Partial Class Form14
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(134, 599)
+        Me.Label46.Location = New System.Drawing.Point(416, 450)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 85
@@ -1001,7 +1003,7 @@ Partial Class Form14
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(260, 599)
+        Me.Label47.Location = New System.Drawing.Point(134, 20)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 86
@@ -1013,7 +1015,7 @@ Partial Class Form14
         Me.GroupBox5.Controls.Add(Me.Button10)
         Me.GroupBox5.Location = New System.Drawing.Point(306, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(242, 54)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox5.TabIndex = 87
         Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
@@ -1036,7 +1038,7 @@ Partial Class Form14
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(386, 599)
+        Me.Label48.Location = New System.Drawing.Point(8, 52)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 88
@@ -1044,7 +1046,7 @@ Partial Class Form14
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(512, 599)
+        Me.Label49.Location = New System.Drawing.Point(542, 450)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 89
@@ -1144,6 +1146,7 @@ Partial Class Form14
         '
         Me.ListBox4.Location = New System.Drawing.Point(8, 651)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 101
         '
@@ -1151,6 +1154,7 @@ Partial Class Form14
         '
         Me.ListBox5.Location = New System.Drawing.Point(214, 651)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 102
         '
@@ -1158,6 +1162,7 @@ Partial Class Form14
         '
         Me.ListBox6.Location = New System.Drawing.Point(420, 651)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 103
         '
@@ -1166,7 +1171,7 @@ Partial Class Form14
         Me.GroupBox8.Controls.Add(Me.Button3)
         Me.GroupBox8.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox8.TabIndex = 104
         Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
@@ -1181,7 +1186,7 @@ Partial Class Form14
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(626, 651)
+        Me.Label59.Location = New System.Drawing.Point(8, 52)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 105
@@ -1189,7 +1194,7 @@ Partial Class Form14
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(752, 651)
+        Me.Label60.Location = New System.Drawing.Point(134, 52)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 106
@@ -1197,7 +1202,7 @@ Partial Class Form14
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(8, 752)
+        Me.Label61.Location = New System.Drawing.Point(668, 450)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 107
@@ -1205,7 +1210,7 @@ Partial Class Form14
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(134, 752)
+        Me.Label62.Location = New System.Drawing.Point(794, 450)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 108
@@ -1215,6 +1220,7 @@ Partial Class Form14
         '
         Me.ListBox7.Location = New System.Drawing.Point(260, 752)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 109
         '
@@ -1222,6 +1228,7 @@ Partial Class Form14
         '
         Me.ListBox8.Location = New System.Drawing.Point(466, 752)
         Me.ListBox8.Name = "ListBox8"
+        Me.ListBox8.Visible = False
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
         Me.ListBox8.TabIndex = 110
         '
@@ -1229,6 +1236,7 @@ Partial Class Form14
         '
         Me.ListBox9.Location = New System.Drawing.Point(672, 752)
         Me.ListBox9.Name = "ListBox9"
+        Me.ListBox9.Visible = False
         Me.ListBox9.Size = New System.Drawing.Size(200, 95)
         Me.ListBox9.TabIndex = 111
         '
@@ -1355,7 +1363,7 @@ Partial Class Form14
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(850, 879)
+        Me.Button4.Location = New System.Drawing.Point(260, 52)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 127
@@ -1403,7 +1411,7 @@ Partial Class Form14
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(538, 911)
+        Me.Button11.Location = New System.Drawing.Point(260, 20)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 133
@@ -1411,7 +1419,7 @@ Partial Class Form14
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(644, 911)
+        Me.Button12.Location = New System.Drawing.Point(8, 173)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 134
@@ -1419,7 +1427,7 @@ Partial Class Form14
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(750, 911)
+        Me.Button13.Location = New System.Drawing.Point(114, 173)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 135
@@ -1427,7 +1435,7 @@ Partial Class Form14
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(856, 911)
+        Me.Button14.Location = New System.Drawing.Point(220, 173)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 136
@@ -1435,7 +1443,7 @@ Partial Class Form14
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(8, 943)
+        Me.Button15.Location = New System.Drawing.Point(264, 150)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 137
@@ -1443,7 +1451,7 @@ Partial Class Form14
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(114, 943)
+        Me.Button16.Location = New System.Drawing.Point(8, 276)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 138
@@ -1469,6 +1477,7 @@ Partial Class Form14
         '
         Me.ProgressBar1.Location = New System.Drawing.Point(432, 943)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 141
         '
@@ -1476,7 +1485,7 @@ Partial Class Form14
         '
         Me.GroupBox9.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox9.TabIndex = 142
         Me.GroupBox9.Text = ""
         Me.GroupBox9.Visible = False
@@ -1489,13 +1498,13 @@ Partial Class Form14
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 478)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.GroupBox23)
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.ListBox3)
+        Me.GroupBox2.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox5)
         Me.Controls.Add(Me.GroupBox6)
@@ -1504,28 +1513,28 @@ Partial Class Form14
         Me.Controls.Add(Me.GroupBox10)
         Me.Controls.Add(Me.GroupBox9)
         Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Button19)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox9.Controls.Add(Me.Label75)
+        Me.GroupBox9.Controls.Add(Me.Button19)
+        Me.GroupBox9.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
-        Me.Controls.Add(Me.Label81)
-        Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.Label82)
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Controls.Add(Me.Button20)
+        Me.GroupBox11.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.GroupBox12)
-        Me.Controls.Add(Me.Label84)
-        Me.Controls.Add(Me.Label85)
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
-        Me.Controls.Add(Me.Label86)
-        Me.Controls.Add(Me.Button21)
-        Me.Controls.Add(Me.Button22)
-        Me.Controls.Add(Me.Label83)
+        Me.GroupBox12.Controls.Add(Me.Label86)
+        Me.GroupBox12.Controls.Add(Me.Button21)
+        Me.GroupBox12.Controls.Add(Me.Button22)
+        Me.GroupBox2.Controls.Add(Me.Label83)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Label90)
-        Me.Controls.Add(Me.Button51)
+        Me.GroupBox23.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label218)
         Me.Controls.Add(Me.Label186)
         Me.Controls.Add(Me.Label185)
@@ -1562,28 +1571,28 @@ Partial Class Form14
         Me.GroupBox1.Controls.Add(Me.Label30)
         Me.GroupBox1.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.ComboBox1)
-        Me.Controls.Add(Me.Label36)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.Label32)
-        Me.Controls.Add(Me.Label37)
-        Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label43)
-        Me.Controls.Add(Me.Label42)
+        Me.GroupBox2.Controls.Add(Me.Label36)
+        Me.GroupBox2.Controls.Add(Me.Label35)
+        Me.GroupBox2.Controls.Add(Me.Label31)
+        Me.GroupBox2.Controls.Add(Me.TextBox5)
+        Me.GroupBox2.Controls.Add(Me.Label32)
+        Me.GroupBox2.Controls.Add(Me.Label37)
+        Me.GroupBox2.Controls.Add(Me.Label38)
+        Me.GroupBox3.Controls.Add(Me.Label43)
+        Me.GroupBox3.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label40)
         Me.Controls.Add(Me.Label44)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker2)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label33)
-        Me.Controls.Add(Me.Label34)
+        Me.GroupBox2.Controls.Add(Me.Label2)
+        Me.GroupBox2.Controls.Add(Me.Label22)
+        Me.GroupBox2.Controls.Add(Me.Label33)
+        Me.GroupBox3.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.Label45)
+        Me.GroupBox4.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.Label46)
-        Me.Controls.Add(Me.Label47)
-        Me.Controls.Add(Me.Label48)
+        Me.GroupBox4.Controls.Add(Me.Label47)
+        Me.GroupBox5.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label49)
         Me.GroupBox6.Controls.Add(Me.Label39)
         Me.GroupBox6.Controls.Add(Me.Label51)
@@ -1597,8 +1606,8 @@ Partial Class Form14
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
-        Me.Controls.Add(Me.Label59)
-        Me.Controls.Add(Me.Label60)
+        Me.GroupBox8.Controls.Add(Me.Label59)
+        Me.GroupBox8.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox7)
@@ -1618,18 +1627,18 @@ Partial Class Form14
         Me.GroupBox10.Controls.Add(Me.Label74)
         Me.GroupBox10.Controls.Add(Me.Button1)
         Me.GroupBox10.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button4)
+        Me.GroupBox8.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
         Me.GroupBox7.Controls.Add(Me.Button6)
         Me.GroupBox7.Controls.Add(Me.Button7)
         Me.GroupBox6.Controls.Add(Me.Button8)
         Me.GroupBox6.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
+        Me.GroupBox4.Controls.Add(Me.Button11)
+        Me.GroupBox3.Controls.Add(Me.Button12)
+        Me.GroupBox3.Controls.Add(Me.Button13)
+        Me.GroupBox3.Controls.Add(Me.Button14)
+        Me.GroupBox2.Controls.Add(Me.Button15)
+        Me.GroupBox2.Controls.Add(Me.Button16)
         Me.GroupBox1.Controls.Add(Me.Button17)
         Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
