@@ -383,6 +383,7 @@ Partial Class Form101
         '
         Me.ListBox4.Location = New System.Drawing.Point(260, 34)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 11
         '
@@ -390,6 +391,7 @@ Partial Class Form101
         '
         Me.ListBox5.Location = New System.Drawing.Point(466, 34)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 12
         '
@@ -397,6 +399,7 @@ Partial Class Form101
         '
         Me.ListBox6.Location = New System.Drawing.Point(672, 34)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 13
         '
@@ -404,14 +407,14 @@ Partial Class Form101
         '
         Me.GroupBox8.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox8.TabIndex = 14
         Me.GroupBox8.Text = "إضافة حساب"
         Me.GroupBox8.Visible = False
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(8, 135)
+        Me.Label59.Location = New System.Drawing.Point(8, 20)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 15
@@ -419,7 +422,7 @@ Partial Class Form101
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 135)
+        Me.Label60.Location = New System.Drawing.Point(134, 20)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 16
@@ -427,7 +430,7 @@ Partial Class Form101
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(260, 135)
+        Me.Label62.Location = New System.Drawing.Point(260, 20)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 17
@@ -435,7 +438,7 @@ Partial Class Form101
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(386, 135)
+        Me.Label61.Location = New System.Drawing.Point(386, 8)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 18
@@ -445,6 +448,7 @@ Partial Class Form101
         '
         Me.ListBox7.Location = New System.Drawing.Point(512, 135)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 19
         '
@@ -452,6 +456,7 @@ Partial Class Form101
         '
         Me.ListBox8.Location = New System.Drawing.Point(718, 135)
         Me.ListBox8.Name = "ListBox8"
+        Me.ListBox8.Visible = False
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
         Me.ListBox8.TabIndex = 20
         '
@@ -564,6 +569,7 @@ Partial Class Form101
         '
         Me.ListBox9.Location = New System.Drawing.Point(638, 262)
         Me.ListBox9.Name = "ListBox9"
+        Me.ListBox9.Visible = False
         Me.ListBox9.Size = New System.Drawing.Size(200, 95)
         Me.ListBox9.TabIndex = 34
         '
@@ -585,7 +591,7 @@ Partial Class Form101
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(114, 363)
+        Me.Button3.Location = New System.Drawing.Point(8, 46)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 37
@@ -593,7 +599,7 @@ Partial Class Form101
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(220, 363)
+        Me.Button4.Location = New System.Drawing.Point(114, 46)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 38
@@ -641,7 +647,7 @@ Partial Class Form101
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(856, 363)
+        Me.Button10.Location = New System.Drawing.Point(260, 46)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 44
@@ -649,7 +655,7 @@ Partial Class Form101
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(8, 395)
+        Me.Button11.Location = New System.Drawing.Point(260, 20)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 45
@@ -657,7 +663,7 @@ Partial Class Form101
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(114, 395)
+        Me.Button12.Location = New System.Drawing.Point(8, 173)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 46
@@ -665,7 +671,7 @@ Partial Class Form101
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(220, 395)
+        Me.Button13.Location = New System.Drawing.Point(114, 173)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 47
@@ -673,7 +679,7 @@ Partial Class Form101
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(326, 395)
+        Me.Button14.Location = New System.Drawing.Point(220, 173)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 48
@@ -681,7 +687,7 @@ Partial Class Form101
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(432, 395)
+        Me.Button15.Location = New System.Drawing.Point(260, 276)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 49
@@ -689,7 +695,7 @@ Partial Class Form101
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(538, 395)
+        Me.Button16.Location = New System.Drawing.Point(264, 150)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 50
@@ -715,6 +721,7 @@ Partial Class Form101
         '
         Me.ProgressBar1.Location = New System.Drawing.Point(8, 427)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 53
         '
@@ -722,14 +729,14 @@ Partial Class Form101
         '
         Me.GroupBox9.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox9.TabIndex = 54
         Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(164, 427)
+        Me.Label77.Location = New System.Drawing.Point(164, 34)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 55
@@ -737,7 +744,7 @@ Partial Class Form101
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(290, 427)
+        Me.Label75.Location = New System.Drawing.Point(8, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 56
@@ -745,7 +752,7 @@ Partial Class Form101
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(416, 427)
+        Me.Button19.Location = New System.Drawing.Point(260, 20)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 57
@@ -753,7 +760,7 @@ Partial Class Form101
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(522, 427)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 58
@@ -762,22 +769,22 @@ Partial Class Form101
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 427)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 34)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 59
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(774, 427)
+        Me.Label207.Location = New System.Drawing.Point(774, 34)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 60
-        Me.Label207.Text = "إخفاء القائمة"
+        Me.Label207.Text = ""
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(8, 459)
+        Me.Label78.Location = New System.Drawing.Point(8, 60)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 61
@@ -785,24 +792,24 @@ Partial Class Form101
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(134, 459)
+        Me.Label79.Location = New System.Drawing.Point(134, 60)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 62
-        Me.Label79.Text = "إخفاء القائمة"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
         Me.GroupBox11.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox11.TabIndex = 63
         Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(260, 459)
+        Me.Label80.Location = New System.Drawing.Point(260, 60)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 64
@@ -810,7 +817,7 @@ Partial Class Form101
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(386, 459)
+        Me.Label81.Location = New System.Drawing.Point(8, 20)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 65
@@ -818,7 +825,7 @@ Partial Class Form101
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(512, 459)
+        Me.Button20.Location = New System.Drawing.Point(260, 20)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 66
@@ -826,7 +833,7 @@ Partial Class Form101
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(618, 459)
+        Me.Label82.Location = New System.Drawing.Point(134, 20)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 67
@@ -836,14 +843,14 @@ Partial Class Form101
         '
         Me.GroupBox12.Location = New System.Drawing.Point(420, 8)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox12.TabIndex = 68
         Me.GroupBox12.Text = "حساب غير موجود"
         Me.GroupBox12.Visible = False
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(744, 459)
+        Me.Label84.Location = New System.Drawing.Point(8, 20)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 69
@@ -851,7 +858,7 @@ Partial Class Form101
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(8, 491)
+        Me.Label85.Location = New System.Drawing.Point(134, 20)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 70
@@ -859,7 +866,7 @@ Partial Class Form101
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(134, 491)
+        Me.Label87.Location = New System.Drawing.Point(134, 86)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 71
@@ -867,7 +874,7 @@ Partial Class Form101
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(260, 491)
+        Me.Label86.Location = New System.Drawing.Point(260, 20)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 72
@@ -875,7 +882,7 @@ Partial Class Form101
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(386, 491)
+        Me.Button21.Location = New System.Drawing.Point(8, 46)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 73
@@ -883,7 +890,7 @@ Partial Class Form101
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(492, 491)
+        Me.Button22.Location = New System.Drawing.Point(114, 46)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 74
@@ -891,24 +898,24 @@ Partial Class Form101
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(598, 491)
+        Me.Label83.Location = New System.Drawing.Point(8, 46)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 75
-        Me.Label83.Text = "إخفاء القائمة"
+        Me.Label83.Text = ""
         '
         'DateTimePicker1
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 491)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 86)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 76
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(8, 523)
+        Me.Label90.Location = New System.Drawing.Point(8, 112)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 77
@@ -916,7 +923,7 @@ Partial Class Form101
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(134, 523)
+        Me.Label88.Location = New System.Drawing.Point(134, 112)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 78
@@ -924,7 +931,7 @@ Partial Class Form101
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(260, 523)
+        Me.TextBox8.Location = New System.Drawing.Point(260, 112)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 79
@@ -934,7 +941,7 @@ Partial Class Form101
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(626, 8)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 80
         Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
@@ -949,7 +956,7 @@ Partial Class Form101
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(416, 523)
+        Me.Button51.Location = New System.Drawing.Point(8, 52)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 81
@@ -957,7 +964,7 @@ Partial Class Form101
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(522, 523)
+        Me.Label218.Location = New System.Drawing.Point(522, 112)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 82
@@ -965,7 +972,7 @@ Partial Class Form101
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(648, 523)
+        Me.Label186.Location = New System.Drawing.Point(648, 112)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 83
@@ -973,7 +980,7 @@ Partial Class Form101
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(774, 523)
+        Me.Label185.Location = New System.Drawing.Point(774, 112)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 84
@@ -981,7 +988,7 @@ Partial Class Form101
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(8, 555)
+        Me.Label191.Location = New System.Drawing.Point(8, 138)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 85
@@ -989,7 +996,7 @@ Partial Class Form101
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(134, 555)
+        Me.Label89.Location = New System.Drawing.Point(134, 138)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 86
@@ -997,7 +1004,7 @@ Partial Class Form101
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(260, 555)
+        Me.Label91.Location = New System.Drawing.Point(260, 138)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 87
@@ -1005,7 +1012,7 @@ Partial Class Form101
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(386, 555)
+        Me.Label92.Location = New System.Drawing.Point(386, 138)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 88
@@ -1013,7 +1020,7 @@ Partial Class Form101
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(512, 555)
+        Me.Label93.Location = New System.Drawing.Point(512, 138)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 89
@@ -1021,28 +1028,28 @@ Partial Class Form101
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(638, 555)
+        Me.ComboBox5.Location = New System.Drawing.Point(638, 138)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox5.TabIndex = 90
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(794, 555)
+        Me.ComboBox19.Location = New System.Drawing.Point(794, 138)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 91
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(8, 582)
+        Me.TextBox7.Location = New System.Drawing.Point(8, 165)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
         Me.TextBox7.TabIndex = 92
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(164, 582)
+        Me.Label17.Location = New System.Drawing.Point(164, 165)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 93
@@ -1050,7 +1057,7 @@ Partial Class Form101
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(290, 582)
+        Me.Label18.Location = New System.Drawing.Point(290, 165)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 94
@@ -1058,36 +1065,36 @@ Partial Class Form101
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(416, 582)
+        Me.Label19.Location = New System.Drawing.Point(416, 165)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 95
-        Me.Label19.Text = "إخفاء القائمة"
+        Me.Label19.Text = ""
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(542, 582)
+        Me.TextBox3.Location = New System.Drawing.Point(542, 165)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 96
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(698, 582)
+        Me.TextBox2.Location = New System.Drawing.Point(698, 165)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 97
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 608)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 191)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 98
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(164, 608)
+        Me.Label15.Location = New System.Drawing.Point(164, 191)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 99
@@ -1095,7 +1102,7 @@ Partial Class Form101
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 608)
+        Me.Label14.Location = New System.Drawing.Point(290, 191)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 100
@@ -1103,7 +1110,7 @@ Partial Class Form101
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(416, 608)
+        Me.Label13.Location = New System.Drawing.Point(416, 191)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 101
@@ -1111,7 +1118,7 @@ Partial Class Form101
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(542, 608)
+        Me.Label12.Location = New System.Drawing.Point(542, 191)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 102
@@ -1119,7 +1126,7 @@ Partial Class Form101
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(668, 608)
+        Me.Label11.Location = New System.Drawing.Point(668, 191)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 103
@@ -1127,7 +1134,7 @@ Partial Class Form101
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(794, 608)
+        Me.Label10.Location = New System.Drawing.Point(794, 191)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 104
@@ -1135,7 +1142,7 @@ Partial Class Form101
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 634)
+        Me.Label9.Location = New System.Drawing.Point(8, 217)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 105
@@ -1143,15 +1150,15 @@ Partial Class Form101
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(134, 634)
+        Me.Label8.Location = New System.Drawing.Point(134, 217)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 106
-        Me.Label8.Text = "إخفاء القائمة"
+        Me.Label8.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 634)
+        Me.Label7.Location = New System.Drawing.Point(260, 217)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 107
@@ -1159,46 +1166,46 @@ Partial Class Form101
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(386, 634)
+        Me.Label6.Location = New System.Drawing.Point(386, 217)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 108
-        Me.Label6.Text = "إخفاء القائمة"
+        Me.Label6.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(512, 634)
+        Me.Label5.Location = New System.Drawing.Point(512, 217)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 109
-        Me.Label5.Text = "إخفاء القائمة"
+        Me.Label5.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(638, 634)
+        Me.Label4.Location = New System.Drawing.Point(638, 217)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 110
-        Me.Label4.Text = "إخفاء القائمة"
+        Me.Label4.Text = ""
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(764, 634)
+        Me.Label3.Location = New System.Drawing.Point(764, 217)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 111
-        Me.Label3.Text = "إخفاء القائمة"
+        Me.Label3.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 660)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 243)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 112
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(774, 660)
+        Me.Label20.Location = New System.Drawing.Point(774, 243)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 113
@@ -1206,7 +1213,7 @@ Partial Class Form101
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 866)
+        Me.Label21.Location = New System.Drawing.Point(8, 449)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 114
@@ -1214,15 +1221,15 @@ Partial Class Form101
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(134, 866)
+        Me.Label23.Location = New System.Drawing.Point(134, 449)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 115
-        Me.Label23.Text = "إخفاء القائمة"
+        Me.Label23.Text = ""
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(260, 866)
+        Me.Label24.Location = New System.Drawing.Point(260, 449)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 116
@@ -1230,7 +1237,7 @@ Partial Class Form101
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(386, 866)
+        Me.Label25.Location = New System.Drawing.Point(386, 449)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 117
@@ -1238,7 +1245,7 @@ Partial Class Form101
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(512, 866)
+        Me.Label26.Location = New System.Drawing.Point(512, 449)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 118
@@ -1246,7 +1253,7 @@ Partial Class Form101
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(638, 866)
+        Me.Label27.Location = New System.Drawing.Point(638, 449)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 119
@@ -1254,7 +1261,7 @@ Partial Class Form101
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(542, 602)
+        Me.ListBox2.Location = New System.Drawing.Point(542, 185)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 120
@@ -1300,7 +1307,7 @@ Partial Class Form101
         Me.GroupBox2.Controls.Add(Me.TextBox6)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(322, 48)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 312)
         Me.GroupBox2.TabIndex = 124
         Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
@@ -1321,7 +1328,7 @@ Partial Class Form101
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(668, 912)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 150)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(250, 120)
         Me.ListBox3.TabIndex = 125
@@ -1329,14 +1336,14 @@ Partial Class Form101
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(134, 892)
+        Me.ComboBox1.Location = New System.Drawing.Point(134, 475)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 126
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(290, 892)
+        Me.Label38.Location = New System.Drawing.Point(134, 276)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 127
@@ -1344,7 +1351,7 @@ Partial Class Form101
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(416, 892)
+        Me.Label39.Location = New System.Drawing.Point(134, 46)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 128
@@ -1352,46 +1359,46 @@ Partial Class Form101
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(542, 892)
+        Me.Label40.Location = New System.Drawing.Point(260, 46)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 129
-        Me.Label40.Text = "إخفاء القائمة"
+        Me.Label40.Text = ""
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(668, 892)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 124)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 130
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(824, 892)
+        Me.Label41.Location = New System.Drawing.Point(8, 72)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 131
-        Me.Label41.Text = "إخفاء القائمة"
+        Me.Label41.Text = ""
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(8, 919)
+        Me.Label42.Location = New System.Drawing.Point(134, 72)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 132
-        Me.Label42.Text = "إخفاء القائمة"
+        Me.Label42.Text = ""
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(134, 919)
+        Me.Label43.Location = New System.Drawing.Point(260, 72)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 133
-        Me.Label43.Text = "إخفاء القائمة"
+        Me.Label43.Text = ""
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(260, 919)
+        Me.Label44.Location = New System.Drawing.Point(260, 502)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
@@ -1404,7 +1411,7 @@ Partial Class Form101
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 209)
         Me.GroupBox3.TabIndex = 135
         Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
@@ -1433,7 +1440,7 @@ Partial Class Form101
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(386, 919)
+        Me.Label45.Location = New System.Drawing.Point(8, 147)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 136
@@ -1441,7 +1448,7 @@ Partial Class Form101
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(512, 919)
+        Me.Label47.Location = New System.Drawing.Point(134, 147)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 137
@@ -1493,7 +1500,7 @@ Partial Class Form101
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(638, 919)
+        Me.Label48.Location = New System.Drawing.Point(638, 502)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 138
@@ -1501,7 +1508,7 @@ Partial Class Form101
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(764, 919)
+        Me.Label16.Location = New System.Drawing.Point(764, 502)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 139
@@ -1517,22 +1524,22 @@ Partial Class Form101
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(134, 945)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(134, 528)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 141
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(290, 945)
+        Me.Label2.Location = New System.Drawing.Point(8, 98)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 142
-        Me.Label2.Text = "إخفاء القائمة"
+        Me.Label2.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(416, 945)
+        Me.Label22.Location = New System.Drawing.Point(8, 276)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 143
@@ -1540,15 +1547,15 @@ Partial Class Form101
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(542, 945)
+        Me.Label28.Location = New System.Drawing.Point(134, 98)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 144
-        Me.Label28.Text = "إخفاء القائمة"
+        Me.Label28.Text = ""
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(668, 945)
+        Me.Label29.Location = New System.Drawing.Point(260, 147)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 145
@@ -1558,13 +1565,14 @@ Partial Class Form101
         '
         Me.GroupBox4.Location = New System.Drawing.Point(8, 971)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.Visible = False
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox4.TabIndex = 146
         Me.GroupBox4.Text = ""
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(214, 971)
+        Me.Label31.Location = New System.Drawing.Point(8, 20)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 147
@@ -1572,7 +1580,7 @@ Partial Class Form101
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(340, 971)
+        Me.Label32.Location = New System.Drawing.Point(134, 20)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 148
@@ -1580,7 +1588,7 @@ Partial Class Form101
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(466, 971)
+        Me.Label33.Location = New System.Drawing.Point(466, 554)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 149
@@ -1591,7 +1599,7 @@ Partial Class Form101
         Me.GroupBox5.Controls.Add(Me.Label50)
         Me.GroupBox5.Location = New System.Drawing.Point(634, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox5.TabIndex = 150
         Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
@@ -1606,7 +1614,7 @@ Partial Class Form101
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(592, 971)
+        Me.Label34.Location = New System.Drawing.Point(8, 46)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 151
@@ -1614,7 +1622,7 @@ Partial Class Form101
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(718, 971)
+        Me.Label49.Location = New System.Drawing.Point(134, 46)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 152
@@ -1628,7 +1636,7 @@ Partial Class Form101
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 582)
         Me.Controls.Add(Me.GroupBox6)
         Me.Controls.Add(Me.GroupBox7)
         Me.Controls.Add(Me.GroupBox8)
@@ -1640,7 +1648,7 @@ Partial Class Form101
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.ListBox3)
+        Me.GroupBox2.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox5)
         Me.GroupBox6.Controls.Add(Me.Label30)
@@ -1655,9 +1663,9 @@ Partial Class Form101
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
-        Me.Controls.Add(Me.Label59)
-        Me.Controls.Add(Me.Label60)
-        Me.Controls.Add(Me.Label62)
+        Me.GroupBox8.Controls.Add(Me.Label59)
+        Me.GroupBox8.Controls.Add(Me.Label60)
+        Me.GroupBox8.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.Label61)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.ListBox8)
@@ -1676,47 +1684,47 @@ Partial Class Form101
         Me.Controls.Add(Me.ListBox9)
         Me.GroupBox10.Controls.Add(Me.Button1)
         Me.GroupBox10.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button4)
+        Me.GroupBox8.Controls.Add(Me.Button3)
+        Me.GroupBox8.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
         Me.GroupBox7.Controls.Add(Me.Button6)
         Me.GroupBox7.Controls.Add(Me.Button7)
         Me.GroupBox6.Controls.Add(Me.Button8)
         Me.GroupBox6.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
+        Me.GroupBox5.Controls.Add(Me.Button10)
+        Me.GroupBox4.Controls.Add(Me.Button11)
+        Me.GroupBox3.Controls.Add(Me.Button12)
+        Me.GroupBox3.Controls.Add(Me.Button13)
+        Me.GroupBox3.Controls.Add(Me.Button14)
+        Me.GroupBox2.Controls.Add(Me.Button15)
+        Me.GroupBox2.Controls.Add(Me.Button16)
         Me.GroupBox1.Controls.Add(Me.Button17)
         Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Button19)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox9.Controls.Add(Me.Label75)
+        Me.GroupBox9.Controls.Add(Me.Button19)
+        Me.GroupBox9.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
-        Me.Controls.Add(Me.Label81)
-        Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.Label82)
-        Me.Controls.Add(Me.Label84)
-        Me.Controls.Add(Me.Label85)
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Controls.Add(Me.Button20)
+        Me.GroupBox11.Controls.Add(Me.Label82)
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
-        Me.Controls.Add(Me.Label86)
-        Me.Controls.Add(Me.Button21)
-        Me.Controls.Add(Me.Button22)
-        Me.Controls.Add(Me.Label83)
+        Me.GroupBox12.Controls.Add(Me.Label86)
+        Me.GroupBox12.Controls.Add(Me.Button21)
+        Me.GroupBox12.Controls.Add(Me.Button22)
+        Me.GroupBox2.Controls.Add(Me.Label83)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.Label88)
         Me.Controls.Add(Me.TextBox8)
-        Me.Controls.Add(Me.Button51)
+        Me.GroupBox23.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label218)
         Me.Controls.Add(Me.Label186)
         Me.Controls.Add(Me.Label185)
@@ -1758,30 +1766,30 @@ Partial Class Form101
         Me.GroupBox1.Controls.Add(Me.Label35)
         Me.GroupBox1.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.ComboBox1)
-        Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.Label41)
-        Me.Controls.Add(Me.Label42)
-        Me.Controls.Add(Me.Label43)
+        Me.GroupBox2.Controls.Add(Me.Label38)
+        Me.GroupBox2.Controls.Add(Me.Label39)
+        Me.GroupBox2.Controls.Add(Me.Label40)
+        Me.GroupBox2.Controls.Add(Me.TextBox5)
+        Me.GroupBox2.Controls.Add(Me.Label41)
+        Me.GroupBox2.Controls.Add(Me.Label42)
+        Me.GroupBox2.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label44)
-        Me.Controls.Add(Me.Label45)
-        Me.Controls.Add(Me.Label47)
+        Me.GroupBox3.Controls.Add(Me.Label45)
+        Me.GroupBox3.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.Label16)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DateTimePicker2)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label28)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox2.Controls.Add(Me.Label2)
+        Me.GroupBox2.Controls.Add(Me.Label22)
+        Me.GroupBox2.Controls.Add(Me.Label28)
+        Me.GroupBox3.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.Label32)
+        Me.GroupBox4.Controls.Add(Me.Label31)
+        Me.GroupBox4.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label33)
-        Me.Controls.Add(Me.Label34)
-        Me.Controls.Add(Me.Label49)
+        Me.GroupBox5.Controls.Add(Me.Label34)
+        Me.GroupBox5.Controls.Add(Me.Label49)
         Me.Menu = Me.MainMenu1
         Me.Name = "Form101"
         Me.Text = "سند يومية"
