@@ -254,7 +254,7 @@ Partial Class Form90
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(8, 33)
+        Me.Button11.Location = New System.Drawing.Point(260, 20)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 0
@@ -262,7 +262,7 @@ Partial Class Form90
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(114, 33)
+        Me.Button12.Location = New System.Drawing.Point(8, 173)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 1
@@ -270,7 +270,7 @@ Partial Class Form90
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(220, 33)
+        Me.Button13.Location = New System.Drawing.Point(114, 173)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 2
@@ -278,7 +278,7 @@ Partial Class Form90
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(326, 33)
+        Me.Button14.Location = New System.Drawing.Point(220, 173)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 3
@@ -286,7 +286,7 @@ Partial Class Form90
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(432, 33)
+        Me.Button15.Location = New System.Drawing.Point(214, 150)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 4
@@ -294,7 +294,7 @@ Partial Class Form90
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(538, 33)
+        Me.Button16.Location = New System.Drawing.Point(8, 251)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 5
@@ -320,6 +320,7 @@ Partial Class Form90
         '
         Me.ProgressBar1.Location = New System.Drawing.Point(8, 65)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 8
         '
@@ -327,14 +328,14 @@ Partial Class Form90
         '
         Me.GroupBox9.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox9.TabIndex = 9
         Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(164, 65)
+        Me.Label77.Location = New System.Drawing.Point(164, 33)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 10
@@ -342,7 +343,7 @@ Partial Class Form90
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(290, 65)
+        Me.Label75.Location = New System.Drawing.Point(8, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 11
@@ -350,7 +351,7 @@ Partial Class Form90
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(416, 65)
+        Me.Button19.Location = New System.Drawing.Point(260, 20)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 12
@@ -358,7 +359,7 @@ Partial Class Form90
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(522, 65)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 13
@@ -367,47 +368,47 @@ Partial Class Form90
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 65)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 33)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 14
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(774, 65)
+        Me.Label207.Location = New System.Drawing.Point(774, 33)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 15
-        Me.Label207.Text = "إخفاء القائمة"
+        Me.Label207.Text = ""
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(8, 97)
+        Me.Label78.Location = New System.Drawing.Point(8, 59)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 16
-        Me.Label78.Text = "إخفاء القائمة"
+        Me.Label78.Text = ""
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(134, 97)
+        Me.Label79.Location = New System.Drawing.Point(290, 33)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 17
-        Me.Label79.Text = "إخفاء القائمة"
+        Me.Label79.Text = ""
         '
         'GroupBox11
         '
         Me.GroupBox11.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox11.TabIndex = 18
         Me.GroupBox11.Text = "حساب غير موجود"
         Me.GroupBox11.Visible = False
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(260, 97)
+        Me.Label80.Location = New System.Drawing.Point(416, 33)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 19
@@ -415,7 +416,7 @@ Partial Class Form90
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(386, 97)
+        Me.Label81.Location = New System.Drawing.Point(8, 20)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 20
@@ -423,7 +424,7 @@ Partial Class Form90
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(512, 97)
+        Me.Button20.Location = New System.Drawing.Point(260, 20)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 21
@@ -431,7 +432,7 @@ Partial Class Form90
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(618, 97)
+        Me.Label82.Location = New System.Drawing.Point(134, 20)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 22
@@ -441,14 +442,14 @@ Partial Class Form90
         '
         Me.GroupBox12.Location = New System.Drawing.Point(420, 33)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox12.TabIndex = 23
         Me.GroupBox12.Text = "حساب غير موجود"
         Me.GroupBox12.Visible = False
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(744, 97)
+        Me.Label84.Location = New System.Drawing.Point(8, 20)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 24
@@ -456,7 +457,7 @@ Partial Class Form90
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(8, 129)
+        Me.Label85.Location = New System.Drawing.Point(134, 20)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 25
@@ -464,7 +465,7 @@ Partial Class Form90
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(134, 129)
+        Me.Label87.Location = New System.Drawing.Point(520, 33)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 26
@@ -472,7 +473,7 @@ Partial Class Form90
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(260, 129)
+        Me.Label86.Location = New System.Drawing.Point(260, 20)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 27
@@ -480,7 +481,7 @@ Partial Class Form90
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(386, 129)
+        Me.Button21.Location = New System.Drawing.Point(8, 46)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 28
@@ -488,7 +489,7 @@ Partial Class Form90
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(492, 129)
+        Me.Button22.Location = New System.Drawing.Point(114, 46)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 29
@@ -496,15 +497,15 @@ Partial Class Form90
         '
         'Label83
         '
-        Me.Label83.Location = New System.Drawing.Point(598, 129)
+        Me.Label83.Location = New System.Drawing.Point(8, 46)
         Me.Label83.Name = "Label83"
         Me.Label83.Size = New System.Drawing.Size(120, 20)
         Me.Label83.TabIndex = 30
-        Me.Label83.Text = "إخفاء القائمة"
+        Me.Label83.Text = ""
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(724, 129)
+        Me.CheckBox1.Location = New System.Drawing.Point(724, 59)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 31
@@ -512,7 +513,7 @@ Partial Class Form90
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 161)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 86)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 32
@@ -521,14 +522,14 @@ Partial Class Form90
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(164, 161)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(164, 86)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 33
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(320, 161)
+        Me.Label90.Location = New System.Drawing.Point(320, 86)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 34
@@ -536,14 +537,14 @@ Partial Class Form90
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(446, 161)
+        Me.TextBox8.Location = New System.Drawing.Point(446, 86)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 35
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(602, 161)
+        Me.Label19.Location = New System.Drawing.Point(602, 86)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 36
@@ -554,7 +555,7 @@ Partial Class Form90
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(626, 33)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 37
         Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
@@ -569,7 +570,7 @@ Partial Class Form90
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(728, 161)
+        Me.Button51.Location = New System.Drawing.Point(8, 52)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 38
@@ -577,7 +578,7 @@ Partial Class Form90
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(834, 161)
+        Me.Label218.Location = New System.Drawing.Point(834, 86)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 39
@@ -585,7 +586,7 @@ Partial Class Form90
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(8, 193)
+        Me.Label186.Location = New System.Drawing.Point(8, 112)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 40
@@ -593,7 +594,7 @@ Partial Class Form90
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(134, 193)
+        Me.Label185.Location = New System.Drawing.Point(134, 112)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 41
@@ -601,7 +602,7 @@ Partial Class Form90
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(260, 193)
+        Me.Label191.Location = New System.Drawing.Point(260, 112)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 42
@@ -609,21 +610,21 @@ Partial Class Form90
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(386, 193)
+        Me.ComboBox19.Location = New System.Drawing.Point(386, 112)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 43
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(542, 193)
+        Me.PictureBox1.Location = New System.Drawing.Point(776, 301)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox1.TabIndex = 44
         '
         'CheckBox2
         '
-        Me.CheckBox2.Location = New System.Drawing.Point(648, 193)
+        Me.CheckBox2.Location = New System.Drawing.Point(648, 112)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox2.TabIndex = 45
@@ -631,14 +632,14 @@ Partial Class Form90
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(794, 193)
+        Me.ComboBox3.Location = New System.Drawing.Point(794, 112)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox3.TabIndex = 46
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(8, 279)
+        Me.Label88.Location = New System.Drawing.Point(8, 139)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 47
@@ -646,14 +647,14 @@ Partial Class Form90
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(134, 279)
+        Me.TextBox9.Location = New System.Drawing.Point(134, 139)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
         Me.TextBox9.TabIndex = 48
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(290, 279)
+        Me.Label92.Location = New System.Drawing.Point(290, 139)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 49
@@ -661,7 +662,7 @@ Partial Class Form90
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(416, 279)
+        Me.Label89.Location = New System.Drawing.Point(416, 139)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 50
@@ -669,7 +670,7 @@ Partial Class Form90
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(542, 279)
+        Me.Label91.Location = New System.Drawing.Point(542, 139)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 51
@@ -677,28 +678,28 @@ Partial Class Form90
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(668, 279)
+        Me.TextBox7.Location = New System.Drawing.Point(668, 139)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
         Me.TextBox7.TabIndex = 52
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(824, 279)
+        Me.ComboBox11.Location = New System.Drawing.Point(824, 139)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox11.TabIndex = 53
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(8, 306)
+        Me.ComboBox5.Location = New System.Drawing.Point(8, 166)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox5.TabIndex = 54
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(164, 306)
+        Me.Label93.Location = New System.Drawing.Point(164, 166)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 55
@@ -706,7 +707,7 @@ Partial Class Form90
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(290, 306)
+        Me.Label94.Location = New System.Drawing.Point(290, 166)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 56
@@ -714,14 +715,14 @@ Partial Class Form90
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(416, 306)
+        Me.ComboBox2.Location = New System.Drawing.Point(416, 166)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox2.TabIndex = 57
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(572, 306)
+        Me.Label95.Location = New System.Drawing.Point(572, 166)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 58
@@ -729,7 +730,7 @@ Partial Class Form90
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(698, 306)
+        Me.Label96.Location = New System.Drawing.Point(698, 166)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 59
@@ -737,7 +738,7 @@ Partial Class Form90
         '
         'Label97
         '
-        Me.Label97.Location = New System.Drawing.Point(824, 306)
+        Me.Label97.Location = New System.Drawing.Point(824, 166)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 60
@@ -745,7 +746,7 @@ Partial Class Form90
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(8, 333)
+        Me.Label98.Location = New System.Drawing.Point(8, 193)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
         Me.Label98.TabIndex = 61
@@ -753,21 +754,21 @@ Partial Class Form90
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(134, 333)
+        Me.TextBox2.Location = New System.Drawing.Point(134, 193)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 62
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(290, 333)
+        Me.TextBox1.Location = New System.Drawing.Point(290, 193)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 63
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(446, 333)
+        Me.Label16.Location = New System.Drawing.Point(446, 193)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 64
@@ -775,7 +776,7 @@ Partial Class Form90
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(572, 333)
+        Me.Label15.Location = New System.Drawing.Point(572, 193)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 65
@@ -783,7 +784,7 @@ Partial Class Form90
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(698, 333)
+        Me.Label14.Location = New System.Drawing.Point(698, 193)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 66
@@ -791,7 +792,7 @@ Partial Class Form90
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(824, 333)
+        Me.Label13.Location = New System.Drawing.Point(824, 193)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 67
@@ -799,7 +800,7 @@ Partial Class Form90
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 359)
+        Me.Label12.Location = New System.Drawing.Point(8, 219)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 68
@@ -807,7 +808,7 @@ Partial Class Form90
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 359)
+        Me.Label11.Location = New System.Drawing.Point(134, 219)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 69
@@ -815,7 +816,7 @@ Partial Class Form90
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(260, 359)
+        Me.Label10.Location = New System.Drawing.Point(260, 219)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 70
@@ -823,7 +824,7 @@ Partial Class Form90
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(386, 359)
+        Me.Label9.Location = New System.Drawing.Point(386, 219)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 71
@@ -831,15 +832,15 @@ Partial Class Form90
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(512, 359)
+        Me.Label8.Location = New System.Drawing.Point(512, 219)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 72
-        Me.Label8.Text = "إخفاء القائمة"
+        Me.Label8.Text = ""
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(638, 359)
+        Me.Label7.Location = New System.Drawing.Point(638, 219)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 73
@@ -847,53 +848,53 @@ Partial Class Form90
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(764, 359)
+        Me.Label6.Location = New System.Drawing.Point(764, 219)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 74
-        Me.Label6.Text = "إخفاء القائمة"
+        Me.Label6.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(8, 385)
+        Me.Label5.Location = New System.Drawing.Point(8, 245)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 75
-        Me.Label5.Text = "إخفاء القائمة"
+        Me.Label5.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(134, 385)
+        Me.Label4.Location = New System.Drawing.Point(134, 245)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 76
-        Me.Label4.Text = "إخفاء القائمة"
+        Me.Label4.Text = ""
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(260, 385)
+        Me.Label3.Location = New System.Drawing.Point(260, 245)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 77
-        Me.Label3.Text = "إخفاء القائمة"
+        Me.Label3.Text = ""
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 411)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 271)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 78
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 411)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 271)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 79
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 617)
+        Me.Label17.Location = New System.Drawing.Point(8, 477)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 80
@@ -901,7 +902,7 @@ Partial Class Form90
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 617)
+        Me.Label18.Location = New System.Drawing.Point(134, 477)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 81
@@ -909,7 +910,7 @@ Partial Class Form90
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(260, 617)
+        Me.Label20.Location = New System.Drawing.Point(260, 477)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 82
@@ -917,7 +918,7 @@ Partial Class Form90
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(386, 617)
+        Me.Label27.Location = New System.Drawing.Point(386, 477)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 83
@@ -925,7 +926,7 @@ Partial Class Form90
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(512, 617)
+        Me.Label26.Location = New System.Drawing.Point(512, 477)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 84
@@ -933,7 +934,7 @@ Partial Class Form90
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(638, 617)
+        Me.Label25.Location = New System.Drawing.Point(638, 477)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 85
@@ -941,7 +942,7 @@ Partial Class Form90
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(764, 617)
+        Me.Label24.Location = New System.Drawing.Point(764, 477)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 86
@@ -949,7 +950,7 @@ Partial Class Form90
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 643)
+        Me.Label21.Location = New System.Drawing.Point(8, 503)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 87
@@ -957,7 +958,7 @@ Partial Class Form90
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(134, 643)
+        Me.Label22.Location = New System.Drawing.Point(134, 503)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 88
@@ -965,7 +966,7 @@ Partial Class Form90
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(774, 431)
+        Me.ListBox2.Location = New System.Drawing.Point(714, 149)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 89
@@ -1010,7 +1011,7 @@ Partial Class Form90
         Me.GroupBox2.Controls.Add(Me.TextBox4)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(166, 48)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 287)
         Me.GroupBox2.TabIndex = 93
         Me.GroupBox2.Text = "حساب جديد"
         Me.GroupBox2.Visible = False
@@ -1024,7 +1025,7 @@ Partial Class Form90
         '
         'ListBox3
         '
-        Me.ListBox3.Location = New System.Drawing.Point(512, 643)
+        Me.ListBox3.Location = New System.Drawing.Point(8, 150)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
         Me.ListBox3.TabIndex = 94
@@ -1032,14 +1033,14 @@ Partial Class Form90
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"قبض بطاقة"})
-        Me.ComboBox1.Location = New System.Drawing.Point(718, 643)
+        Me.ComboBox1.Location = New System.Drawing.Point(718, 503)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 95
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(8, 744)
+        Me.Label36.Location = New System.Drawing.Point(134, 46)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 96
@@ -1047,7 +1048,7 @@ Partial Class Form90
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(134, 744)
+        Me.Label35.Location = New System.Drawing.Point(260, 46)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 97
@@ -1055,49 +1056,49 @@ Partial Class Form90
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(260, 744)
+        Me.Label34.Location = New System.Drawing.Point(8, 72)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 98
-        Me.Label34.Text = "إخفاء القائمة"
+        Me.Label34.Text = ""
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(386, 744)
+        Me.TextBox5.Location = New System.Drawing.Point(8, 124)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 99
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(542, 744)
+        Me.Label33.Location = New System.Drawing.Point(134, 72)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 100
-        Me.Label33.Text = "إخفاء القائمة"
+        Me.Label33.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(668, 744)
+        Me.Label32.Location = New System.Drawing.Point(260, 72)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 101
-        Me.Label32.Text = "إخفاء القائمة"
+        Me.Label32.Text = ""
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(794, 744)
+        Me.TextBox6.Location = New System.Drawing.Point(164, 124)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 102
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(8, 770)
+        Me.Label31.Location = New System.Drawing.Point(8, 98)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 103
-        Me.Label31.Text = "إخفاء القائمة"
+        Me.Label31.Text = ""
         '
         'GroupBox3
         '
@@ -1106,7 +1107,7 @@ Partial Class Form90
         Me.GroupBox3.Controls.Add(Me.ListBox1)
         Me.GroupBox3.Location = New System.Drawing.Point(180, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(292, 149)
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 209)
         Me.GroupBox3.TabIndex = 104
         Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
@@ -1135,7 +1136,7 @@ Partial Class Form90
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(134, 770)
+        Me.Label43.Location = New System.Drawing.Point(8, 147)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 105
@@ -1143,7 +1144,7 @@ Partial Class Form90
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(260, 770)
+        Me.Label42.Location = New System.Drawing.Point(134, 147)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 106
@@ -1200,7 +1201,7 @@ Partial Class Form90
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(386, 770)
+        Me.Label37.Location = New System.Drawing.Point(260, 503)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 107
@@ -1208,7 +1209,7 @@ Partial Class Form90
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(512, 770)
+        Me.Label38.Location = New System.Drawing.Point(386, 503)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 108
@@ -1226,13 +1227,14 @@ Partial Class Form90
         '
         Me.GroupBox4.Location = New System.Drawing.Point(764, 770)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.Visible = False
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox4.TabIndex = 110
         Me.GroupBox4.Text = ""
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(8, 836)
+        Me.Label23.Location = New System.Drawing.Point(8, 20)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 111
@@ -1240,7 +1242,7 @@ Partial Class Form90
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(134, 836)
+        Me.Label39.Location = New System.Drawing.Point(868, 503)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 112
@@ -1248,7 +1250,7 @@ Partial Class Form90
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(260, 836)
+        Me.Label40.Location = New System.Drawing.Point(134, 20)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 113
@@ -1256,15 +1258,15 @@ Partial Class Form90
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(386, 836)
+        Me.Label44.Location = New System.Drawing.Point(134, 98)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 114
-        Me.Label44.Text = "إخفاء القائمة"
+        Me.Label44.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(512, 836)
+        Me.Label45.Location = New System.Drawing.Point(512, 503)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 115
@@ -1272,15 +1274,15 @@ Partial Class Form90
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(638, 836)
+        Me.Label46.Location = New System.Drawing.Point(260, 98)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 116
-        Me.Label46.Text = "إخفاء القائمة"
+        Me.Label46.Text = ""
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(764, 836)
+        Me.Label47.Location = New System.Drawing.Point(260, 147)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 117
@@ -1291,7 +1293,7 @@ Partial Class Form90
         Me.GroupBox5.Controls.Add(Me.Label49)
         Me.GroupBox5.Location = New System.Drawing.Point(478, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox5.TabIndex = 118
         Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
@@ -1306,7 +1308,7 @@ Partial Class Form90
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(8, 862)
+        Me.Label48.Location = New System.Drawing.Point(8, 46)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 119
@@ -1314,7 +1316,7 @@ Partial Class Form90
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(134, 862)
+        Me.Label50.Location = New System.Drawing.Point(134, 46)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 120
@@ -1414,6 +1416,7 @@ Partial Class Form90
         '
         Me.ListBox4.Location = New System.Drawing.Point(512, 888)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 132
         '
@@ -1421,6 +1424,7 @@ Partial Class Form90
         '
         Me.ListBox5.Location = New System.Drawing.Point(718, 888)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 133
         '
@@ -1428,14 +1432,14 @@ Partial Class Form90
         '
         Me.GroupBox8.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox8.TabIndex = 134
         Me.GroupBox8.Text = "تأكيد إضافة الحساب"
         Me.GroupBox8.Visible = False
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(8, 989)
+        Me.Label59.Location = New System.Drawing.Point(8, 20)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 135
@@ -1443,7 +1447,7 @@ Partial Class Form90
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(134, 989)
+        Me.Label60.Location = New System.Drawing.Point(134, 20)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 136
@@ -1451,7 +1455,7 @@ Partial Class Form90
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(260, 989)
+        Me.Label61.Location = New System.Drawing.Point(134, 59)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 137
@@ -1459,7 +1463,7 @@ Partial Class Form90
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(386, 989)
+        Me.Label62.Location = New System.Drawing.Point(260, 20)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 138
@@ -1469,6 +1473,7 @@ Partial Class Form90
         '
         Me.ListBox6.Location = New System.Drawing.Point(512, 989)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 139
         '
@@ -1476,6 +1481,7 @@ Partial Class Form90
         '
         Me.ListBox7.Location = New System.Drawing.Point(718, 989)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 140
         '
@@ -1588,6 +1594,7 @@ Partial Class Form90
         '
         Me.ListBox8.Location = New System.Drawing.Point(638, 1116)
         Me.ListBox8.Name = "ListBox8"
+        Me.ListBox8.Visible = False
         Me.ListBox8.Size = New System.Drawing.Size(200, 95)
         Me.ListBox8.TabIndex = 154
         '
@@ -1609,7 +1616,7 @@ Partial Class Form90
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(114, 1217)
+        Me.Button3.Location = New System.Drawing.Point(8, 46)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 157
@@ -1617,7 +1624,7 @@ Partial Class Form90
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(220, 1217)
+        Me.Button4.Location = New System.Drawing.Point(114, 46)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 158
@@ -1665,7 +1672,7 @@ Partial Class Form90
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(856, 1217)
+        Me.Button10.Location = New System.Drawing.Point(260, 46)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 164
@@ -1706,7 +1713,7 @@ Partial Class Form90
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(8, 1249)
+        Me.ComboBox6.Location = New System.Drawing.Point(560, 59)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox6.TabIndex = 166
@@ -1722,7 +1729,7 @@ Partial Class Form90
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 532)
         Me.Controls.Add(Me.GroupBox9)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.GroupBox12)
@@ -1736,41 +1743,41 @@ Partial Class Form90
         Me.Controls.Add(Me.GroupBox7)
         Me.Controls.Add(Me.GroupBox8)
         Me.Controls.Add(Me.GroupBox10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
+        Me.GroupBox4.Controls.Add(Me.Button11)
+        Me.GroupBox3.Controls.Add(Me.Button12)
+        Me.GroupBox3.Controls.Add(Me.Button13)
+        Me.GroupBox3.Controls.Add(Me.Button14)
+        Me.GroupBox2.Controls.Add(Me.Button15)
+        Me.GroupBox2.Controls.Add(Me.Button16)
         Me.GroupBox1.Controls.Add(Me.Button17)
         Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Button19)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox9.Controls.Add(Me.Label75)
+        Me.GroupBox9.Controls.Add(Me.Button19)
+        Me.GroupBox9.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label80)
-        Me.Controls.Add(Me.Label81)
-        Me.Controls.Add(Me.Button20)
-        Me.Controls.Add(Me.Label82)
-        Me.Controls.Add(Me.Label84)
-        Me.Controls.Add(Me.Label85)
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Controls.Add(Me.Button20)
+        Me.GroupBox11.Controls.Add(Me.Label82)
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
-        Me.Controls.Add(Me.Label86)
-        Me.Controls.Add(Me.Button21)
-        Me.Controls.Add(Me.Button22)
-        Me.Controls.Add(Me.Label83)
+        Me.GroupBox12.Controls.Add(Me.Label86)
+        Me.GroupBox12.Controls.Add(Me.Button21)
+        Me.GroupBox12.Controls.Add(Me.Button22)
+        Me.GroupBox2.Controls.Add(Me.Label83)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.DateTimePicker2)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Label90)
         Me.Controls.Add(Me.TextBox8)
         Me.Controls.Add(Me.Label19)
-        Me.Controls.Add(Me.Button51)
+        Me.GroupBox23.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label218)
         Me.Controls.Add(Me.Label186)
         Me.Controls.Add(Me.Label185)
@@ -1823,31 +1830,31 @@ Partial Class Form90
         Me.Controls.Add(Me.Label22)
         Me.GroupBox1.Controls.Add(Me.Label30)
         Me.GroupBox1.Controls.Add(Me.Label29)
-        Me.Controls.Add(Me.ListBox3)
+        Me.GroupBox2.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ComboBox1)
-        Me.Controls.Add(Me.Label36)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label34)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.Label33)
-        Me.Controls.Add(Me.Label32)
-        Me.Controls.Add(Me.TextBox6)
-        Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.Label43)
-        Me.Controls.Add(Me.Label42)
+        Me.GroupBox2.Controls.Add(Me.Label36)
+        Me.GroupBox2.Controls.Add(Me.Label35)
+        Me.GroupBox2.Controls.Add(Me.Label34)
+        Me.GroupBox2.Controls.Add(Me.TextBox5)
+        Me.GroupBox2.Controls.Add(Me.Label33)
+        Me.GroupBox2.Controls.Add(Me.Label32)
+        Me.GroupBox2.Controls.Add(Me.TextBox6)
+        Me.GroupBox2.Controls.Add(Me.Label31)
+        Me.GroupBox3.Controls.Add(Me.Label43)
+        Me.GroupBox3.Controls.Add(Me.Label42)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.Label38)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.Label23)
+        Me.GroupBox4.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.Label44)
+        Me.GroupBox4.Controls.Add(Me.Label40)
+        Me.GroupBox2.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.Label45)
-        Me.Controls.Add(Me.Label46)
-        Me.Controls.Add(Me.Label47)
-        Me.Controls.Add(Me.Label48)
-        Me.Controls.Add(Me.Label50)
+        Me.GroupBox2.Controls.Add(Me.Label46)
+        Me.GroupBox3.Controls.Add(Me.Label47)
+        Me.GroupBox5.Controls.Add(Me.Label48)
+        Me.GroupBox5.Controls.Add(Me.Label50)
         Me.GroupBox6.Controls.Add(Me.Label2)
         Me.GroupBox6.Controls.Add(Me.Label51)
         Me.GroupBox6.Controls.Add(Me.Label52)
@@ -1859,10 +1866,10 @@ Partial Class Form90
         Me.GroupBox7.Controls.Add(Me.Label58)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
-        Me.Controls.Add(Me.Label59)
-        Me.Controls.Add(Me.Label60)
+        Me.GroupBox8.Controls.Add(Me.Label59)
+        Me.GroupBox8.Controls.Add(Me.Label60)
         Me.Controls.Add(Me.Label61)
-        Me.Controls.Add(Me.Label62)
+        Me.GroupBox8.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
         Me.GroupBox10.Controls.Add(Me.Label72)
@@ -1880,14 +1887,14 @@ Partial Class Form90
         Me.Controls.Add(Me.ListBox8)
         Me.GroupBox10.Controls.Add(Me.Button1)
         Me.GroupBox10.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button4)
+        Me.GroupBox8.Controls.Add(Me.Button3)
+        Me.GroupBox8.Controls.Add(Me.Button4)
         Me.GroupBox7.Controls.Add(Me.Button5)
         Me.GroupBox7.Controls.Add(Me.Button6)
         Me.GroupBox7.Controls.Add(Me.Button7)
         Me.GroupBox6.Controls.Add(Me.Button8)
         Me.GroupBox6.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
+        Me.GroupBox5.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.ComboBox6)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Menu = Me.MainMenu1
