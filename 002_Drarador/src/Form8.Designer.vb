@@ -229,7 +229,7 @@ Partial Class Form8
         '
         'Label82
         '
-        Me.Label82.Location = New System.Drawing.Point(8, 33)
+        Me.Label82.Location = New System.Drawing.Point(8, 20)
         Me.Label82.Name = "Label82"
         Me.Label82.Size = New System.Drawing.Size(120, 20)
         Me.Label82.TabIndex = 0
@@ -239,13 +239,14 @@ Partial Class Form8
         '
         Me.GroupBox12.Location = New System.Drawing.Point(134, 33)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox12.Visible = False
+        Me.GroupBox12.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox12.TabIndex = 1
         Me.GroupBox12.Text = "حساب غير موجود"
         '
         'Label84
         '
-        Me.Label84.Location = New System.Drawing.Point(340, 33)
+        Me.Label84.Location = New System.Drawing.Point(8, 20)
         Me.Label84.Name = "Label84"
         Me.Label84.Size = New System.Drawing.Size(120, 20)
         Me.Label84.TabIndex = 2
@@ -253,7 +254,7 @@ Partial Class Form8
         '
         'Label85
         '
-        Me.Label85.Location = New System.Drawing.Point(466, 33)
+        Me.Label85.Location = New System.Drawing.Point(134, 20)
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(120, 20)
         Me.Label85.TabIndex = 3
@@ -261,7 +262,7 @@ Partial Class Form8
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(592, 33)
+        Me.Label87.Location = New System.Drawing.Point(134, 398)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 4
@@ -269,7 +270,7 @@ Partial Class Form8
         '
         'Label86
         '
-        Me.Label86.Location = New System.Drawing.Point(718, 33)
+        Me.Label86.Location = New System.Drawing.Point(260, 20)
         Me.Label86.Name = "Label86"
         Me.Label86.Size = New System.Drawing.Size(120, 20)
         Me.Label86.TabIndex = 5
@@ -277,7 +278,7 @@ Partial Class Form8
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(844, 33)
+        Me.Button21.Location = New System.Drawing.Point(8, 46)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New System.Drawing.Size(100, 26)
         Me.Button21.TabIndex = 6
@@ -285,7 +286,7 @@ Partial Class Form8
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(8, 99)
+        Me.Button22.Location = New System.Drawing.Point(114, 46)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(100, 26)
         Me.Button22.TabIndex = 7
@@ -295,21 +296,21 @@ Partial Class Form8
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(114, 99)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(114, 33)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 8
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(270, 99)
+        Me.ComboBox19.Location = New System.Drawing.Point(270, 33)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 9
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(426, 99)
+        Me.TextBox7.Location = New System.Drawing.Point(426, 33)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
         Me.TextBox7.TabIndex = 10
@@ -318,35 +319,35 @@ Partial Class Form8
         '
         Me.DateTimePicker3.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker3.Location = New System.Drawing.Point(582, 99)
+        Me.DateTimePicker3.Location = New System.Drawing.Point(582, 33)
         Me.DateTimePicker3.Name = "DateTimePicker3"
         Me.DateTimePicker3.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker3.TabIndex = 11
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(738, 99)
+        Me.ComboBox4.Location = New System.Drawing.Point(738, 33)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox4.TabIndex = 12
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(8, 131)
+        Me.ComboBox2.Location = New System.Drawing.Point(8, 60)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox2.TabIndex = 13
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(164, 131)
+        Me.TextBox9.Location = New System.Drawing.Point(164, 60)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
         Me.TextBox9.TabIndex = 14
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(320, 131)
+        Me.Label93.Location = New System.Drawing.Point(320, 60)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 15
@@ -354,7 +355,7 @@ Partial Class Form8
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(446, 131)
+        Me.Label63.Location = New System.Drawing.Point(446, 60)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 16
@@ -362,28 +363,28 @@ Partial Class Form8
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(572, 131)
+        Me.ComboBox3.Location = New System.Drawing.Point(572, 60)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox3.TabIndex = 17
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(728, 131)
+        Me.TextBox8.Location = New System.Drawing.Point(728, 60)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 18
         '
         'ComboBox11
         '
-        Me.ComboBox11.Location = New System.Drawing.Point(8, 158)
+        Me.ComboBox11.Location = New System.Drawing.Point(8, 87)
         Me.ComboBox11.Name = "ComboBox11"
         Me.ComboBox11.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox11.TabIndex = 19
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(164, 158)
+        Me.Label68.Location = New System.Drawing.Point(164, 87)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 20
@@ -392,35 +393,35 @@ Partial Class Form8
         'ComboBox1
         '
         Me.ComboBox1.Items.AddRange(New Object() {"قبض بطاقة"})
-        Me.ComboBox1.Location = New System.Drawing.Point(290, 158)
+        Me.ComboBox1.Location = New System.Drawing.Point(290, 87)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 21
         '
         'ComboBox6
         '
-        Me.ComboBox6.Location = New System.Drawing.Point(446, 158)
+        Me.ComboBox6.Location = New System.Drawing.Point(446, 87)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox6.TabIndex = 22
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(602, 158)
+        Me.TextBox4.Location = New System.Drawing.Point(602, 87)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 23
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(758, 158)
+        Me.TextBox5.Location = New System.Drawing.Point(758, 87)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 20)
         Me.TextBox5.TabIndex = 24
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(8, 185)
+        Me.Label31.Location = New System.Drawing.Point(8, 114)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 25
@@ -428,21 +429,21 @@ Partial Class Form8
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(134, 185)
+        Me.TextBox2.Location = New System.Drawing.Point(134, 114)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 26
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(290, 185)
+        Me.TextBox1.Location = New System.Drawing.Point(290, 114)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 27
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(446, 185)
+        Me.Label12.Location = New System.Drawing.Point(446, 114)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 28
@@ -450,7 +451,7 @@ Partial Class Form8
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(572, 185)
+        Me.Label11.Location = New System.Drawing.Point(572, 114)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 29
@@ -458,7 +459,7 @@ Partial Class Form8
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(698, 185)
+        Me.Label10.Location = New System.Drawing.Point(698, 114)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 30
@@ -466,7 +467,7 @@ Partial Class Form8
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(824, 185)
+        Me.Label9.Location = New System.Drawing.Point(824, 114)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 31
@@ -474,21 +475,21 @@ Partial Class Form8
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 211)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 140)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 32
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(774, 211)
+        Me.TextBox3.Location = New System.Drawing.Point(774, 140)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 33
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(8, 417)
+        Me.Label17.Location = New System.Drawing.Point(8, 346)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 34
@@ -496,7 +497,7 @@ Partial Class Form8
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(134, 417)
+        Me.Label18.Location = New System.Drawing.Point(134, 346)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 35
@@ -504,7 +505,7 @@ Partial Class Form8
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(260, 417)
+        Me.Label25.Location = New System.Drawing.Point(260, 346)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 36
@@ -512,7 +513,7 @@ Partial Class Form8
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(386, 417)
+        Me.Label24.Location = New System.Drawing.Point(386, 346)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 37
@@ -520,7 +521,7 @@ Partial Class Form8
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(512, 417)
+        Me.Label21.Location = New System.Drawing.Point(512, 346)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 38
@@ -528,7 +529,7 @@ Partial Class Form8
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(638, 417)
+        Me.Label37.Location = New System.Drawing.Point(638, 346)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 39
@@ -539,7 +540,7 @@ Partial Class Form8
         Me.GroupBox23.Controls.Add(Me.Button52)
         Me.GroupBox23.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox23.Name = "GroupBox23"
-        Me.GroupBox23.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 40
         Me.GroupBox23.Text = "النسخة التجريبية"
         Me.GroupBox23.Visible = False
@@ -554,7 +555,7 @@ Partial Class Form8
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(764, 417)
+        Me.CheckBox1.Location = New System.Drawing.Point(764, 346)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 41
@@ -562,14 +563,14 @@ Partial Class Form8
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 443)
+        Me.TextBox6.Location = New System.Drawing.Point(8, 372)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 42
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(164, 443)
+        Me.TextBox11.Location = New System.Drawing.Point(164, 372)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(150, 20)
         Me.TextBox11.TabIndex = 43
@@ -584,7 +585,7 @@ Partial Class Form8
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(320, 443)
+        Me.Label23.Location = New System.Drawing.Point(8, 20)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 45
@@ -592,7 +593,7 @@ Partial Class Form8
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(446, 443)
+        Me.Label39.Location = New System.Drawing.Point(446, 372)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 46
@@ -600,7 +601,7 @@ Partial Class Form8
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(572, 443)
+        Me.Label40.Location = New System.Drawing.Point(134, 20)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 47
@@ -608,7 +609,7 @@ Partial Class Form8
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(698, 443)
+        Me.Label47.Location = New System.Drawing.Point(8, 147)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 48
@@ -619,7 +620,7 @@ Partial Class Form8
         Me.GroupBox5.Controls.Add(Me.Label49)
         Me.GroupBox5.Location = New System.Drawing.Point(336, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox5.TabIndex = 49
         Me.GroupBox5.Text = "تنبيه"
         Me.GroupBox5.Visible = False
@@ -634,7 +635,7 @@ Partial Class Form8
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(824, 443)
+        Me.Label48.Location = New System.Drawing.Point(8, 46)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 50
@@ -642,7 +643,7 @@ Partial Class Form8
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(8, 469)
+        Me.Label50.Location = New System.Drawing.Point(134, 46)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 51
@@ -780,7 +781,7 @@ Partial Class Form8
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(8, 527)
+        Me.Button10.Location = New System.Drawing.Point(260, 46)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 68
@@ -788,7 +789,7 @@ Partial Class Form8
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(114, 527)
+        Me.Button11.Location = New System.Drawing.Point(260, 20)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 69
@@ -796,7 +797,7 @@ Partial Class Form8
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(220, 527)
+        Me.Button12.Location = New System.Drawing.Point(8, 173)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 70
@@ -804,7 +805,7 @@ Partial Class Form8
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(326, 527)
+        Me.Button13.Location = New System.Drawing.Point(114, 173)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 71
@@ -812,7 +813,7 @@ Partial Class Form8
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(432, 527)
+        Me.Button14.Location = New System.Drawing.Point(220, 173)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 72
@@ -828,7 +829,7 @@ Partial Class Form8
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(644, 527)
+        Me.Button18.Location = New System.Drawing.Point(134, 78)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 74
@@ -836,7 +837,7 @@ Partial Class Form8
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(750, 527)
+        Me.ProgressBar1.Location = New System.Drawing.Point(750, 372)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 75
@@ -845,14 +846,14 @@ Partial Class Form8
         '
         Me.GroupBox9.Location = New System.Drawing.Point(8, 33)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox9.TabIndex = 76
         Me.GroupBox9.Text = "تنبيه"
         Me.GroupBox9.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(8, 559)
+        Me.Label77.Location = New System.Drawing.Point(8, 398)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 77
@@ -860,7 +861,7 @@ Partial Class Form8
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(134, 559)
+        Me.Label75.Location = New System.Drawing.Point(8, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 78
@@ -868,7 +869,7 @@ Partial Class Form8
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(260, 559)
+        Me.Button19.Location = New System.Drawing.Point(260, 20)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 79
@@ -876,7 +877,7 @@ Partial Class Form8
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(366, 559)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 80
@@ -885,14 +886,14 @@ Partial Class Form8
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(492, 559)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(492, 398)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 81
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(618, 559)
+        Me.Label207.Location = New System.Drawing.Point(618, 398)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 82
@@ -900,7 +901,7 @@ Partial Class Form8
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(744, 559)
+        Me.Label78.Location = New System.Drawing.Point(744, 398)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 83
@@ -908,7 +909,7 @@ Partial Class Form8
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(8, 591)
+        Me.Label79.Location = New System.Drawing.Point(8, 424)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 84
@@ -918,13 +919,14 @@ Partial Class Form8
         '
         Me.GroupBox11.Location = New System.Drawing.Point(134, 591)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox11.Visible = False
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox11.TabIndex = 85
         Me.GroupBox11.Text = ""
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(340, 591)
+        Me.Label80.Location = New System.Drawing.Point(340, 424)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 86
@@ -932,7 +934,7 @@ Partial Class Form8
         '
         'Label81
         '
-        Me.Label81.Location = New System.Drawing.Point(466, 591)
+        Me.Label81.Location = New System.Drawing.Point(134, 20)
         Me.Label81.Name = "Label81"
         Me.Label81.Size = New System.Drawing.Size(120, 20)
         Me.Label81.TabIndex = 87
@@ -940,7 +942,7 @@ Partial Class Form8
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(592, 591)
+        Me.Button20.Location = New System.Drawing.Point(260, 20)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 88
@@ -996,7 +998,7 @@ Partial Class Form8
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(698, 591)
+        Me.Label15.Location = New System.Drawing.Point(698, 424)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 90
@@ -1004,7 +1006,7 @@ Partial Class Form8
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(824, 591)
+        Me.Label13.Location = New System.Drawing.Point(824, 424)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 91
@@ -1012,7 +1014,7 @@ Partial Class Form8
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(8, 657)
+        Me.Label14.Location = New System.Drawing.Point(8, 450)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 92
@@ -1020,7 +1022,7 @@ Partial Class Form8
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(134, 657)
+        Me.Label16.Location = New System.Drawing.Point(134, 450)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 93
@@ -1028,14 +1030,14 @@ Partial Class Form8
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(260, 657)
+        Me.PictureBox1.Location = New System.Drawing.Point(776, 170)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox1.TabIndex = 94
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(366, 657)
+        Me.Label38.Location = New System.Drawing.Point(366, 450)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 95
@@ -1045,13 +1047,14 @@ Partial Class Form8
         '
         Me.GroupBox4.Location = New System.Drawing.Point(492, 657)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox4.Visible = False
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 56)
         Me.GroupBox4.TabIndex = 96
         Me.GroupBox4.Text = ""
         '
         'Label71
         '
-        Me.Label71.Location = New System.Drawing.Point(698, 657)
+        Me.Label71.Location = New System.Drawing.Point(698, 450)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(120, 20)
         Me.Label71.TabIndex = 97
@@ -1059,7 +1062,7 @@ Partial Class Form8
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(824, 657)
+        Me.Label29.Location = New System.Drawing.Point(8, 78)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 98
@@ -1083,7 +1086,7 @@ Partial Class Form8
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(260, 743)
+        Me.Label42.Location = New System.Drawing.Point(134, 147)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 101
@@ -1091,7 +1094,7 @@ Partial Class Form8
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(386, 743)
+        Me.Label43.Location = New System.Drawing.Point(260, 147)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 102
@@ -1099,39 +1102,39 @@ Partial Class Form8
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(512, 743)
+        Me.Label4.Location = New System.Drawing.Point(744, 476)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 103
-        Me.Label4.Text = "إخفاء القائمة"
+        Me.Label4.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(638, 743)
+        Me.Label5.Location = New System.Drawing.Point(490, 450)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 104
-        Me.Label5.Text = "إخفاء القائمة"
+        Me.Label5.Text = ""
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(764, 743)
+        Me.Label8.Location = New System.Drawing.Point(466, 424)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 105
-        Me.Label8.Text = "إخفاء القائمة"
+        Me.Label8.Text = ""
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(8, 769)
+        Me.Label3.Location = New System.Drawing.Point(8, 476)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 106
-        Me.Label3.Text = "إخفاء القائمة"
+        Me.Label3.Text = ""
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(134, 769)
+        Me.Button51.Location = New System.Drawing.Point(8, 52)
         Me.Button51.Name = "Button51"
         Me.Button51.Size = New System.Drawing.Size(100, 26)
         Me.Button51.TabIndex = 107
@@ -1144,7 +1147,7 @@ Partial Class Form8
         Me.GroupBox3.Controls.Add(Me.Label41)
         Me.GroupBox3.Location = New System.Drawing.Point(214, 33)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(342, 149)
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 209)
         Me.GroupBox3.TabIndex = 108
         Me.GroupBox3.Text = "بحث عن حساب"
         Me.GroupBox3.Visible = False
@@ -1192,7 +1195,7 @@ Partial Class Form8
         Me.GroupBox1.Controls.Add(Me.Label28)
         Me.GroupBox1.Location = New System.Drawing.Point(562, 33)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(394, 80)
+        Me.GroupBox1.Size = New System.Drawing.Size(394, 114)
         Me.GroupBox1.TabIndex = 109
         Me.GroupBox1.Text = "تأكيد الحذف"
         Me.GroupBox1.Visible = False
@@ -1207,7 +1210,7 @@ Partial Class Form8
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(240, 769)
+        Me.Label26.Location = New System.Drawing.Point(240, 476)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 110
@@ -1215,7 +1218,7 @@ Partial Class Form8
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(366, 769)
+        Me.Label27.Location = New System.Drawing.Point(366, 476)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 111
@@ -1232,7 +1235,7 @@ Partial Class Form8
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(492, 769)
+        Me.Label7.Location = New System.Drawing.Point(492, 476)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 113
@@ -1240,7 +1243,7 @@ Partial Class Form8
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(618, 769)
+        Me.Label64.Location = New System.Drawing.Point(618, 476)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 114
@@ -1257,7 +1260,7 @@ Partial Class Form8
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 504)
         Me.Controls.Add(Me.GroupBox23)
         Me.Controls.Add(Me.ListBox2)
         Me.Controls.Add(Me.GroupBox5)
@@ -1267,14 +1270,14 @@ Partial Class Form8
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.Label82)
+        Me.GroupBox11.Controls.Add(Me.Label82)
         Me.Controls.Add(Me.GroupBox12)
-        Me.Controls.Add(Me.Label84)
-        Me.Controls.Add(Me.Label85)
+        Me.GroupBox12.Controls.Add(Me.Label84)
+        Me.GroupBox12.Controls.Add(Me.Label85)
         Me.Controls.Add(Me.Label87)
-        Me.Controls.Add(Me.Label86)
-        Me.Controls.Add(Me.Button21)
-        Me.Controls.Add(Me.Button22)
+        Me.GroupBox12.Controls.Add(Me.Label86)
+        Me.GroupBox12.Controls.Add(Me.Button21)
+        Me.GroupBox12.Controls.Add(Me.Button22)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.ComboBox19)
         Me.Controls.Add(Me.TextBox7)
@@ -1310,12 +1313,12 @@ Partial Class Form8
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.TextBox11)
-        Me.Controls.Add(Me.Label23)
+        Me.GroupBox4.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.Label47)
-        Me.Controls.Add(Me.Label48)
-        Me.Controls.Add(Me.Label50)
+        Me.GroupBox4.Controls.Add(Me.Label40)
+        Me.GroupBox3.Controls.Add(Me.Label47)
+        Me.GroupBox5.Controls.Add(Me.Label48)
+        Me.GroupBox5.Controls.Add(Me.Label50)
         Me.GroupBox6.Controls.Add(Me.Label2)
         Me.GroupBox6.Controls.Add(Me.Label51)
         Me.GroupBox6.Controls.Add(Me.Label52)
@@ -1330,26 +1333,26 @@ Partial Class Form8
         Me.GroupBox7.Controls.Add(Me.Button7)
         Me.GroupBox6.Controls.Add(Me.Button8)
         Me.GroupBox6.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
+        Me.GroupBox5.Controls.Add(Me.Button10)
+        Me.GroupBox4.Controls.Add(Me.Button11)
+        Me.GroupBox3.Controls.Add(Me.Button12)
+        Me.GroupBox3.Controls.Add(Me.Button13)
+        Me.GroupBox3.Controls.Add(Me.Button14)
         Me.GroupBox1.Controls.Add(Me.Button17)
-        Me.Controls.Add(Me.Button18)
+        Me.GroupBox1.Controls.Add(Me.Button18)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Button19)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox9.Controls.Add(Me.Label75)
+        Me.GroupBox9.Controls.Add(Me.Button19)
+        Me.GroupBox9.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.Label80)
-        Me.Controls.Add(Me.Label81)
-        Me.Controls.Add(Me.Button20)
+        Me.GroupBox11.Controls.Add(Me.Label81)
+        Me.GroupBox11.Controls.Add(Me.Button20)
         Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label14)
@@ -1358,16 +1361,16 @@ Partial Class Form8
         Me.Controls.Add(Me.Label38)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Label71)
-        Me.Controls.Add(Me.Label29)
+        Me.GroupBox1.Controls.Add(Me.Label29)
         Me.GroupBox1.Controls.Add(Me.Label30)
         Me.GroupBox1.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label42)
-        Me.Controls.Add(Me.Label43)
+        Me.GroupBox3.Controls.Add(Me.Label42)
+        Me.GroupBox3.Controls.Add(Me.Label43)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Button51)
+        Me.GroupBox23.Controls.Add(Me.Button51)
         Me.Controls.Add(Me.Label26)
         Me.Controls.Add(Me.Label27)
         Me.Controls.Add(Me.Label7)
