@@ -258,7 +258,7 @@ Partial Class Form20
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 4
-        Me.Label52.Text = "إخفاء القائمة"
+        Me.Label52.Text = ""
         '
         'Label53
         '
@@ -282,7 +282,7 @@ Partial Class Form20
         '
         Me.Label56.Location = New System.Drawing.Point(8, 20)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.Size = New System.Drawing.Size(378, 20)
         Me.Label56.TabIndex = 0
         Me.Label56.Text = ""
         '
@@ -352,7 +352,7 @@ Partial Class Form20
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(8, 66)
+        Me.Label58.Location = New System.Drawing.Point(8, 60)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 15
@@ -360,7 +360,7 @@ Partial Class Form20
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(134, 66)
+        Me.Label59.Location = New System.Drawing.Point(134, 60)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 16
@@ -368,7 +368,7 @@ Partial Class Form20
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(260, 66)
+        Me.Label60.Location = New System.Drawing.Point(260, 60)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 17
@@ -376,21 +376,21 @@ Partial Class Form20
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(386, 66)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(386, 60)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 18
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(542, 66)
+        Me.TextBox6.Location = New System.Drawing.Point(542, 60)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 19
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(698, 66)
+        Me.Button20.Location = New System.Drawing.Point(698, 60)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(100, 26)
         Me.Button20.TabIndex = 20
@@ -398,7 +398,7 @@ Partial Class Form20
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(804, 66)
+        Me.Label61.Location = New System.Drawing.Point(804, 60)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 21
@@ -406,7 +406,7 @@ Partial Class Form20
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(8, 98)
+        Me.PictureBox1.Location = New System.Drawing.Point(776, 148)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox1.TabIndex = 22
@@ -449,7 +449,7 @@ Partial Class Form20
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(114, 98)
+        Me.Label8.Location = New System.Drawing.Point(114, 92)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 23
@@ -457,7 +457,7 @@ Partial Class Form20
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(240, 98)
+        Me.Label9.Location = New System.Drawing.Point(240, 92)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 24
@@ -465,7 +465,7 @@ Partial Class Form20
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(366, 98)
+        Me.Label6.Location = New System.Drawing.Point(366, 92)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 25
@@ -473,7 +473,7 @@ Partial Class Form20
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(492, 98)
+        Me.Label7.Location = New System.Drawing.Point(492, 92)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 26
@@ -481,21 +481,21 @@ Partial Class Form20
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 184)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 118)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 27
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(774, 184)
+        Me.TextBox1.Location = New System.Drawing.Point(774, 118)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 28
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 390)
+        Me.Label12.Location = New System.Drawing.Point(8, 324)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 29
@@ -503,7 +503,7 @@ Partial Class Form20
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 390)
+        Me.Label11.Location = New System.Drawing.Point(134, 324)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 30
@@ -511,7 +511,7 @@ Partial Class Form20
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(260, 390)
+        Me.TextBox2.Location = New System.Drawing.Point(260, 324)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 31
@@ -530,7 +530,7 @@ Partial Class Form20
         '
         Me.Label33.Location = New System.Drawing.Point(8, 20)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(120, 20)
+        Me.Label33.Size = New System.Drawing.Size(378, 20)
         Me.Label33.TabIndex = 0
         Me.Label33.Text = ""
         '
@@ -548,13 +548,13 @@ Partial Class Form20
         '
         Me.Label37.Location = New System.Drawing.Point(8, 20)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.Size = New System.Drawing.Size(378, 20)
         Me.Label37.TabIndex = 0
         Me.Label37.Text = ""
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(416, 390)
+        Me.Label21.Location = New System.Drawing.Point(134, 20)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 34
@@ -562,7 +562,7 @@ Partial Class Form20
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(542, 390)
+        Me.Label20.Location = New System.Drawing.Point(8, 20)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 35
@@ -570,7 +570,7 @@ Partial Class Form20
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(668, 390)
+        Me.Label25.Location = New System.Drawing.Point(260, 147)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 36
@@ -578,7 +578,7 @@ Partial Class Form20
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(794, 390)
+        Me.Label23.Location = New System.Drawing.Point(8, 147)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 37
@@ -586,7 +586,7 @@ Partial Class Form20
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(8, 416)
+        Me.Label24.Location = New System.Drawing.Point(134, 147)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 38
@@ -596,13 +596,14 @@ Partial Class Form20
         '
         Me.GroupBox3.Location = New System.Drawing.Point(134, 416)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox3.Visible = False
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox3.TabIndex = 39
         Me.GroupBox3.Text = ""
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(340, 416)
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 40
@@ -613,7 +614,7 @@ Partial Class Form20
         Me.GroupBox4.Controls.Add(Me.Label30)
         Me.GroupBox4.Location = New System.Drawing.Point(434, 8)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox4.TabIndex = 41
         Me.GroupBox4.Text = "تنبيه"
         Me.GroupBox4.Visible = False
@@ -628,7 +629,7 @@ Partial Class Form20
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(466, 416)
+        Me.Label31.Location = New System.Drawing.Point(8, 46)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 42
@@ -660,7 +661,7 @@ Partial Class Form20
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(134, 880)
+        Me.ListBox2.Location = New System.Drawing.Point(134, 228)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 46
@@ -672,7 +673,7 @@ Partial Class Form20
         Me.GroupBox2.Controls.Add(Me.ListBox1)
         Me.GroupBox2.Location = New System.Drawing.Point(576, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 235)
         Me.GroupBox2.TabIndex = 47
         Me.GroupBox2.Text = "بحث عن حساب"
         Me.GroupBox2.Visible = False
@@ -719,14 +720,14 @@ Partial Class Form20
         '
         Me.GroupBox7.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 140)
         Me.GroupBox7.TabIndex = 51
         Me.GroupBox7.Text = "حساب جديد"
         Me.GroupBox7.Visible = False
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(386, 482)
+        Me.Label42.Location = New System.Drawing.Point(416, 324)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 52
@@ -734,7 +735,7 @@ Partial Class Form20
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(512, 482)
+        Me.Label44.Location = New System.Drawing.Point(134, 46)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 53
@@ -742,7 +743,7 @@ Partial Class Form20
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(638, 482)
+        Me.Label43.Location = New System.Drawing.Point(8, 46)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 54
@@ -750,7 +751,7 @@ Partial Class Form20
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(764, 482)
+        Me.Label45.Location = New System.Drawing.Point(260, 46)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 55
@@ -760,6 +761,7 @@ Partial Class Form20
         '
         Me.ListBox3.Location = New System.Drawing.Point(8, 508)
         Me.ListBox3.Name = "ListBox3"
+        Me.ListBox3.Visible = False
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
         Me.ListBox3.TabIndex = 56
         '
@@ -767,6 +769,7 @@ Partial Class Form20
         '
         Me.ListBox4.Location = New System.Drawing.Point(214, 508)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 57
         '
@@ -774,6 +777,7 @@ Partial Class Form20
         '
         Me.ListBox5.Location = New System.Drawing.Point(420, 508)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 58
         '
@@ -781,6 +785,7 @@ Partial Class Form20
         '
         Me.ListBox6.Location = New System.Drawing.Point(626, 508)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 59
         '
@@ -788,6 +793,7 @@ Partial Class Form20
         '
         Me.ListBox7.Location = New System.Drawing.Point(8, 609)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 60
         '
@@ -796,7 +802,7 @@ Partial Class Form20
         Me.GroupBox8.Controls.Add(Me.Button2)
         Me.GroupBox8.Location = New System.Drawing.Point(214, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox8.TabIndex = 61
         Me.GroupBox8.Text = "القيد غير متوازن"
         Me.GroupBox8.Visible = False
@@ -811,7 +817,7 @@ Partial Class Form20
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(214, 609)
+        Me.Label47.Location = New System.Drawing.Point(8, 52)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 62
@@ -819,7 +825,7 @@ Partial Class Form20
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(340, 609)
+        Me.Label46.Location = New System.Drawing.Point(542, 324)
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(120, 20)
         Me.Label46.TabIndex = 63
@@ -827,7 +833,7 @@ Partial Class Form20
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(466, 609)
+        Me.Label48.Location = New System.Drawing.Point(134, 52)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 64
@@ -837,14 +843,14 @@ Partial Class Form20
         '
         Me.GroupBox9.Location = New System.Drawing.Point(336, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox9.TabIndex = 65
         Me.GroupBox9.Text = "إضافة حساب"
         Me.GroupBox9.Visible = False
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(592, 609)
+        Me.Label49.Location = New System.Drawing.Point(8, 20)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 66
@@ -852,7 +858,7 @@ Partial Class Form20
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(718, 609)
+        Me.Label50.Location = New System.Drawing.Point(668, 324)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 67
@@ -860,7 +866,7 @@ Partial Class Form20
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(844, 609)
+        Me.Label51.Location = New System.Drawing.Point(134, 20)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 68
@@ -868,7 +874,7 @@ Partial Class Form20
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(8, 710)
+        Me.Button1.Location = New System.Drawing.Point(8, 46)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 69
@@ -876,7 +882,7 @@ Partial Class Form20
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(114, 710)
+        Me.Button3.Location = New System.Drawing.Point(8, 104)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 70
@@ -884,7 +890,7 @@ Partial Class Form20
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(220, 710)
+        Me.Button4.Location = New System.Drawing.Point(114, 104)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 71
@@ -932,7 +938,7 @@ Partial Class Form20
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(856, 710)
+        Me.Button10.Location = New System.Drawing.Point(8, 72)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 77
@@ -940,7 +946,7 @@ Partial Class Form20
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(8, 742)
+        Me.Button11.Location = New System.Drawing.Point(8, 46)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 78
@@ -948,7 +954,7 @@ Partial Class Form20
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(114, 742)
+        Me.Button12.Location = New System.Drawing.Point(8, 199)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 79
@@ -956,7 +962,7 @@ Partial Class Form20
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(220, 742)
+        Me.Button13.Location = New System.Drawing.Point(220, 199)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 80
@@ -964,7 +970,7 @@ Partial Class Form20
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(326, 742)
+        Me.Button14.Location = New System.Drawing.Point(114, 199)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 81
@@ -972,7 +978,7 @@ Partial Class Form20
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(432, 742)
+        Me.Button15.Location = New System.Drawing.Point(8, 72)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 82
@@ -980,7 +986,7 @@ Partial Class Form20
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(538, 742)
+        Me.Button16.Location = New System.Drawing.Point(114, 72)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 83
@@ -988,8 +994,9 @@ Partial Class Form20
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(644, 742)
+        Me.ProgressBar1.Location = New System.Drawing.Point(644, 402)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 84
         '
@@ -997,14 +1004,14 @@ Partial Class Form20
         '
         Me.GroupBox10.Location = New System.Drawing.Point(542, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox10.TabIndex = 85
         Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(800, 742)
+        Me.Label77.Location = New System.Drawing.Point(794, 324)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 86
@@ -1012,7 +1019,7 @@ Partial Class Form20
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(8, 774)
+        Me.Label75.Location = New System.Drawing.Point(8, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 87
@@ -1020,7 +1027,7 @@ Partial Class Form20
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(134, 774)
+        Me.Button19.Location = New System.Drawing.Point(8, 46)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 88
@@ -1028,7 +1035,7 @@ Partial Class Form20
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(240, 774)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 89
@@ -1075,22 +1082,22 @@ Partial Class Form20
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(366, 774)
+        Me.PictureBox2.Location = New System.Drawing.Point(290, 350)
         Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
+        Me.PictureBox2.Size = New System.Drawing.Size(24, 20)
         Me.PictureBox2.TabIndex = 90
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(472, 774)
+        Me.Label22.Location = New System.Drawing.Point(260, 20)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 91
-        Me.Label22.Text = "إخفاء القائمة"
+        Me.Label22.Text = ""
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(598, 774)
+        Me.Label26.Location = New System.Drawing.Point(8, 173)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 92
@@ -1098,7 +1105,7 @@ Partial Class Form20
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(724, 774)
+        Me.Label29.Location = New System.Drawing.Point(134, 20)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 93
@@ -1106,7 +1113,7 @@ Partial Class Form20
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(850, 774)
+        Me.Label32.Location = New System.Drawing.Point(134, 46)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 94
@@ -1122,54 +1129,54 @@ Partial Class Form20
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(134, 860)
+        Me.TextBox4.Location = New System.Drawing.Point(134, 350)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 96
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(290, 860)
+        Me.Label15.Location = New System.Drawing.Point(260, 376)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 97
-        Me.Label15.Text = "إخفاء القائمة"
+        Me.Label15.Text = ""
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(416, 860)
+        Me.Label16.Location = New System.Drawing.Point(416, 350)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 98
-        Me.Label16.Text = "إخفاء القائمة"
+        Me.Label16.Text = ""
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(542, 860)
+        Me.Label17.Location = New System.Drawing.Point(542, 350)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 99
-        Me.Label17.Text = "إخفاء القائمة"
+        Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(668, 860)
+        Me.Label18.Location = New System.Drawing.Point(668, 350)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 100
-        Me.Label18.Text = "إخفاء القائمة"
+        Me.Label18.Text = ""
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(794, 860)
+        Me.Label19.Location = New System.Drawing.Point(794, 350)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 101
-        Me.Label19.Text = "إخفاء القائمة"
+        Me.Label19.Text = ""
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(8, 886)
+        Me.Label13.Location = New System.Drawing.Point(8, 376)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 102
@@ -1177,7 +1184,7 @@ Partial Class Form20
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(134, 886)
+        Me.Label14.Location = New System.Drawing.Point(134, 376)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 103
@@ -1191,7 +1198,7 @@ Partial Class Form20
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 404)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.GroupBox5)
         Me.Controls.Add(Me.GroupBox6)
@@ -1233,14 +1240,14 @@ Partial Class Form20
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.Label21)
-        Me.Controls.Add(Me.Label20)
-        Me.Controls.Add(Me.Label25)
-        Me.Controls.Add(Me.Label23)
-        Me.Controls.Add(Me.Label24)
+        Me.GroupBox7.Controls.Add(Me.Label21)
+        Me.GroupBox7.Controls.Add(Me.Label20)
+        Me.GroupBox2.Controls.Add(Me.Label25)
+        Me.GroupBox2.Controls.Add(Me.Label23)
+        Me.GroupBox2.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.GroupBox3)
-        Me.Controls.Add(Me.Label28)
-        Me.Controls.Add(Me.Label31)
+        Me.GroupBox3.Controls.Add(Me.Label28)
+        Me.GroupBox4.Controls.Add(Me.Label31)
         Me.GroupBox5.Controls.Add(Me.Label35)
         Me.GroupBox5.Controls.Add(Me.Label34)
         Me.GroupBox6.Controls.Add(Me.Label39)
@@ -1248,45 +1255,45 @@ Partial Class Form20
         Me.GroupBox6.Controls.Add(Me.Label38)
         Me.GroupBox6.Controls.Add(Me.Label41)
         Me.Controls.Add(Me.Label42)
-        Me.Controls.Add(Me.Label44)
-        Me.Controls.Add(Me.Label43)
-        Me.Controls.Add(Me.Label45)
+        Me.GroupBox7.Controls.Add(Me.Label44)
+        Me.GroupBox7.Controls.Add(Me.Label43)
+        Me.GroupBox7.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
-        Me.Controls.Add(Me.Label47)
+        Me.GroupBox8.Controls.Add(Me.Label47)
         Me.Controls.Add(Me.Label46)
-        Me.Controls.Add(Me.Label48)
-        Me.Controls.Add(Me.Label49)
+        Me.GroupBox8.Controls.Add(Me.Label48)
+        Me.GroupBox9.Controls.Add(Me.Label49)
         Me.Controls.Add(Me.Label50)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button4)
+        Me.GroupBox9.Controls.Add(Me.Label51)
+        Me.GroupBox9.Controls.Add(Me.Button1)
+        Me.GroupBox7.Controls.Add(Me.Button3)
+        Me.GroupBox7.Controls.Add(Me.Button4)
         Me.GroupBox6.Controls.Add(Me.Button5)
         Me.GroupBox6.Controls.Add(Me.Button6)
         Me.GroupBox6.Controls.Add(Me.Button7)
         Me.GroupBox5.Controls.Add(Me.Button8)
         Me.GroupBox5.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
+        Me.GroupBox4.Controls.Add(Me.Button10)
+        Me.GroupBox3.Controls.Add(Me.Button11)
+        Me.GroupBox2.Controls.Add(Me.Button12)
+        Me.GroupBox2.Controls.Add(Me.Button13)
+        Me.GroupBox2.Controls.Add(Me.Button14)
+        Me.GroupBox7.Controls.Add(Me.Button15)
+        Me.GroupBox7.Controls.Add(Me.Button16)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label77)
-        Me.Controls.Add(Me.Label75)
-        Me.Controls.Add(Me.Button19)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox10.Controls.Add(Me.Label75)
+        Me.GroupBox10.Controls.Add(Me.Button19)
+        Me.GroupBox10.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label26)
-        Me.Controls.Add(Me.Label29)
-        Me.Controls.Add(Me.Label32)
+        Me.GroupBox7.Controls.Add(Me.Label22)
+        Me.GroupBox2.Controls.Add(Me.Label26)
+        Me.GroupBox3.Controls.Add(Me.Label29)
+        Me.GroupBox4.Controls.Add(Me.Label32)
         Me.GroupBox5.Controls.Add(Me.Label36)
         Me.Controls.Add(Me.TextBox4)
         Me.Controls.Add(Me.Label15)
