@@ -232,7 +232,7 @@ Partial Class Form98
         Me.GroupBox2.Controls.Add(Me.ListBox1)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(216, 149)
+        Me.GroupBox2.Size = New System.Drawing.Size(394, 235)
         Me.GroupBox2.TabIndex = 9
         Me.GroupBox2.Text = "بحث عن حساب"
         Me.GroupBox2.Visible = False
@@ -256,7 +256,7 @@ Partial Class Form98
         Me.GroupBox4.Controls.Add(Me.Label30)
         Me.GroupBox4.Location = New System.Drawing.Point(230, 8)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox4.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox4.TabIndex = 10
         Me.GroupBox4.Text = "تنبيه"
         Me.GroupBox4.Visible = False
@@ -274,7 +274,7 @@ Partial Class Form98
         Me.GroupBox5.Controls.Add(Me.Label33)
         Me.GroupBox5.Location = New System.Drawing.Point(372, 8)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox5.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox5.TabIndex = 11
         Me.GroupBox5.Text = "إضافة السند"
         Me.GroupBox5.Visible = False
@@ -283,7 +283,7 @@ Partial Class Form98
         '
         Me.Label33.Location = New System.Drawing.Point(8, 20)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(120, 20)
+        Me.Label33.Size = New System.Drawing.Size(378, 20)
         Me.Label33.TabIndex = 0
         Me.Label33.Text = ""
         '
@@ -291,6 +291,7 @@ Partial Class Form98
         '
         Me.ListBox3.Location = New System.Drawing.Point(386, 240)
         Me.ListBox3.Name = "ListBox3"
+        Me.ListBox3.Visible = False
         Me.ListBox3.Size = New System.Drawing.Size(200, 95)
         Me.ListBox3.TabIndex = 12
         '
@@ -298,6 +299,7 @@ Partial Class Form98
         '
         Me.ListBox4.Location = New System.Drawing.Point(592, 240)
         Me.ListBox4.Name = "ListBox4"
+        Me.ListBox4.Visible = False
         Me.ListBox4.Size = New System.Drawing.Size(200, 95)
         Me.ListBox4.TabIndex = 13
         '
@@ -305,12 +307,13 @@ Partial Class Form98
         '
         Me.ListBox5.Location = New System.Drawing.Point(8, 341)
         Me.ListBox5.Name = "ListBox5"
+        Me.ListBox5.Visible = False
         Me.ListBox5.Size = New System.Drawing.Size(200, 95)
         Me.ListBox5.TabIndex = 14
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(214, 341)
+        Me.Button8.Location = New System.Drawing.Point(8, 72)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(100, 26)
         Me.Button8.TabIndex = 15
@@ -318,7 +321,7 @@ Partial Class Form98
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(320, 341)
+        Me.Button10.Location = New System.Drawing.Point(8, 72)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 16
@@ -328,14 +331,14 @@ Partial Class Form98
         '
         Me.GroupBox10.Location = New System.Drawing.Point(514, 8)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox10.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox10.TabIndex = 17
         Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(426, 341)
+        Me.Button19.Location = New System.Drawing.Point(8, 46)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 18
@@ -343,7 +346,7 @@ Partial Class Form98
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(532, 341)
+        Me.TextBox2.Location = New System.Drawing.Point(532, 240)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 19
@@ -351,9 +354,9 @@ Partial Class Form98
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.Label37)
-        Me.GroupBox6.Location = New System.Drawing.Point(720, 8)
+        Me.GroupBox6.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox6.Size = New System.Drawing.Size(394, 134)
         Me.GroupBox6.TabIndex = 20
         Me.GroupBox6.Text = "تخزين التعديلات"
         Me.GroupBox6.Visible = False
@@ -362,16 +365,16 @@ Partial Class Form98
         '
         Me.Label37.Location = New System.Drawing.Point(8, 20)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.Size = New System.Drawing.Size(378, 20)
         Me.Label37.TabIndex = 0
         Me.Label37.Text = ""
         '
         'GroupBox8
         '
         Me.GroupBox8.Controls.Add(Me.Button2)
-        Me.GroupBox8.Location = New System.Drawing.Point(862, 8)
+        Me.GroupBox8.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(116, 54)
+        Me.GroupBox8.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox8.TabIndex = 21
         Me.GroupBox8.Text = "القيد غير متوازن"
         Me.GroupBox8.Visible = False
@@ -386,7 +389,7 @@ Partial Class Form98
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(688, 341)
+        Me.Button5.Location = New System.Drawing.Point(8, 98)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.TabIndex = 22
@@ -394,14 +397,15 @@ Partial Class Form98
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(794, 341)
+        Me.ProgressBar1.Location = New System.Drawing.Point(794, 266)
         Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)
         Me.ProgressBar1.TabIndex = 23
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(8, 896)
+        Me.ListBox2.Location = New System.Drawing.Point(8, 223)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 24
@@ -409,7 +413,7 @@ Partial Class Form98
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(8, 442)
+        Me.Label75.Location = New System.Drawing.Point(8, 20)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(120, 20)
         Me.Label75.TabIndex = 25
@@ -417,14 +421,14 @@ Partial Class Form98
         '
         'DomainUpDown1
         '
-        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 442)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(134, 266)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 26
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(260, 442)
+        Me.Label207.Location = New System.Drawing.Point(260, 266)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 27
@@ -432,7 +436,7 @@ Partial Class Form98
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(386, 442)
+        Me.Label78.Location = New System.Drawing.Point(386, 266)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 28
@@ -440,7 +444,7 @@ Partial Class Form98
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(512, 442)
+        Me.Label79.Location = New System.Drawing.Point(512, 266)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 29
@@ -448,15 +452,15 @@ Partial Class Form98
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(638, 442)
+        Me.Label52.Location = New System.Drawing.Point(638, 266)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(120, 20)
         Me.Label52.TabIndex = 30
-        Me.Label52.Text = "إخفاء القائمة"
+        Me.Label52.Text = ""
         '
         'Label53
         '
-        Me.Label53.Location = New System.Drawing.Point(764, 442)
+        Me.Label53.Location = New System.Drawing.Point(764, 266)
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(120, 20)
         Me.Label53.TabIndex = 31
@@ -467,7 +471,7 @@ Partial Class Form98
         Me.GroupBox11.Controls.Add(Me.Label56)
         Me.GroupBox11.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(136, 48)
+        Me.GroupBox11.Size = New System.Drawing.Size(394, 108)
         Me.GroupBox11.TabIndex = 32
         Me.GroupBox11.Text = "حذف السند"
         Me.GroupBox11.Visible = False
@@ -476,13 +480,13 @@ Partial Class Form98
         '
         Me.Label56.Location = New System.Drawing.Point(8, 20)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(120, 20)
+        Me.Label56.Size = New System.Drawing.Size(378, 20)
         Me.Label56.TabIndex = 0
         Me.Label56.Text = ""
         '
         'Label54
         '
-        Me.Label54.Location = New System.Drawing.Point(8, 468)
+        Me.Label54.Location = New System.Drawing.Point(134, 46)
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(120, 20)
         Me.Label54.TabIndex = 33
@@ -490,7 +494,7 @@ Partial Class Form98
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(134, 468)
+        Me.Label55.Location = New System.Drawing.Point(8, 46)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(120, 20)
         Me.Label55.TabIndex = 34
@@ -498,7 +502,7 @@ Partial Class Form98
         '
         'Label57
         '
-        Me.Label57.Location = New System.Drawing.Point(260, 468)
+        Me.Label57.Location = New System.Drawing.Point(260, 46)
         Me.Label57.Name = "Label57"
         Me.Label57.Size = New System.Drawing.Size(120, 20)
         Me.Label57.TabIndex = 35
@@ -506,7 +510,7 @@ Partial Class Form98
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(386, 468)
+        Me.Button18.Location = New System.Drawing.Point(114, 72)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New System.Drawing.Size(100, 26)
         Me.Button18.TabIndex = 36
@@ -514,7 +518,7 @@ Partial Class Form98
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(492, 468)
+        Me.Button17.Location = New System.Drawing.Point(8, 72)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(100, 26)
         Me.Button17.TabIndex = 37
@@ -522,7 +526,7 @@ Partial Class Form98
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(598, 468)
+        Me.Label10.Location = New System.Drawing.Point(386, 240)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 38
@@ -530,7 +534,7 @@ Partial Class Form98
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(724, 468)
+        Me.TextBox7.Location = New System.Drawing.Point(724, 240)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
         Me.TextBox7.TabIndex = 39
@@ -539,14 +543,14 @@ Partial Class Form98
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 500)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 292)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 40
         '
         'Label58
         '
-        Me.Label58.Location = New System.Drawing.Point(164, 500)
+        Me.Label58.Location = New System.Drawing.Point(164, 292)
         Me.Label58.Name = "Label58"
         Me.Label58.Size = New System.Drawing.Size(120, 20)
         Me.Label58.TabIndex = 41
@@ -554,7 +558,7 @@ Partial Class Form98
         '
         'Label59
         '
-        Me.Label59.Location = New System.Drawing.Point(290, 500)
+        Me.Label59.Location = New System.Drawing.Point(290, 292)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(120, 20)
         Me.Label59.TabIndex = 42
@@ -562,7 +566,7 @@ Partial Class Form98
         '
         'Label60
         '
-        Me.Label60.Location = New System.Drawing.Point(416, 500)
+        Me.Label60.Location = New System.Drawing.Point(416, 292)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(120, 20)
         Me.Label60.TabIndex = 43
@@ -570,21 +574,21 @@ Partial Class Form98
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(542, 500)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(542, 292)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 44
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(698, 500)
+        Me.TextBox6.Location = New System.Drawing.Point(698, 292)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(150, 20)
         Me.TextBox6.TabIndex = 45
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(854, 500)
+        Me.Label61.Location = New System.Drawing.Point(854, 292)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 46
@@ -592,14 +596,14 @@ Partial Class Form98
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(8, 526)
+        Me.ComboBox5.Location = New System.Drawing.Point(8, 318)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox5.TabIndex = 47
         '
         'Label62
         '
-        Me.Label62.Location = New System.Drawing.Point(164, 526)
+        Me.Label62.Location = New System.Drawing.Point(164, 318)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(120, 20)
         Me.Label62.TabIndex = 48
@@ -663,7 +667,7 @@ Partial Class Form98
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 526)
+        Me.Label14.Location = New System.Drawing.Point(290, 318)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 50
@@ -671,7 +675,7 @@ Partial Class Form98
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(416, 526)
+        Me.Label25.Location = New System.Drawing.Point(260, 147)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 51
@@ -679,7 +683,7 @@ Partial Class Form98
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(542, 526)
+        Me.Label34.Location = New System.Drawing.Point(8, 46)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 52
@@ -689,6 +693,7 @@ Partial Class Form98
         '
         Me.ListBox6.Location = New System.Drawing.Point(668, 526)
         Me.ListBox6.Name = "ListBox6"
+        Me.ListBox6.Visible = False
         Me.ListBox6.Size = New System.Drawing.Size(200, 95)
         Me.ListBox6.TabIndex = 53
         '
@@ -696,19 +701,20 @@ Partial Class Form98
         '
         Me.ListBox7.Location = New System.Drawing.Point(8, 627)
         Me.ListBox7.Name = "ListBox7"
+        Me.ListBox7.Visible = False
         Me.ListBox7.Size = New System.Drawing.Size(200, 95)
         Me.ListBox7.TabIndex = 54
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(214, 627)
+        Me.PictureBox2.Location = New System.Drawing.Point(164, 345)
         Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
+        Me.PictureBox2.Size = New System.Drawing.Size(24, 20)
         Me.PictureBox2.TabIndex = 55
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(320, 627)
+        Me.Label31.Location = New System.Drawing.Point(8, 46)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 56
@@ -716,7 +722,7 @@ Partial Class Form98
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(446, 627)
+        Me.Label28.Location = New System.Drawing.Point(8, 20)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 57
@@ -726,13 +732,14 @@ Partial Class Form98
         '
         Me.GroupBox3.Location = New System.Drawing.Point(572, 627)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox3.Visible = False
+        Me.GroupBox3.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox3.TabIndex = 58
         Me.GroupBox3.Text = ""
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(778, 627)
+        Me.Label35.Location = New System.Drawing.Point(134, 46)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 59
@@ -740,7 +747,7 @@ Partial Class Form98
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(8, 728)
+        Me.Label40.Location = New System.Drawing.Point(260, 46)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 60
@@ -748,7 +755,7 @@ Partial Class Form98
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(134, 728)
+        Me.Label44.Location = New System.Drawing.Point(134, 46)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 61
@@ -758,14 +765,14 @@ Partial Class Form98
         '
         Me.GroupBox7.Location = New System.Drawing.Point(372, 8)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox7.Size = New System.Drawing.Size(394, 140)
         Me.GroupBox7.TabIndex = 62
         Me.GroupBox7.Text = "حساب جديد"
         Me.GroupBox7.Visible = False
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(260, 728)
+        Me.Label20.Location = New System.Drawing.Point(8, 20)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 63
@@ -773,7 +780,7 @@ Partial Class Form98
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(386, 728)
+        Me.Label21.Location = New System.Drawing.Point(134, 20)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 64
@@ -781,15 +788,15 @@ Partial Class Form98
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(512, 728)
+        Me.Label22.Location = New System.Drawing.Point(260, 20)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 65
-        Me.Label22.Text = "إخفاء القائمة"
+        Me.Label22.Text = ""
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(638, 728)
+        Me.Label23.Location = New System.Drawing.Point(8, 147)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 66
@@ -797,7 +804,7 @@ Partial Class Form98
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(764, 728)
+        Me.Label24.Location = New System.Drawing.Point(134, 147)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 67
@@ -805,7 +812,7 @@ Partial Class Form98
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(8, 754)
+        Me.Label26.Location = New System.Drawing.Point(8, 173)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 68
@@ -813,7 +820,7 @@ Partial Class Form98
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(134, 754)
+        Me.Label29.Location = New System.Drawing.Point(134, 20)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 69
@@ -821,7 +828,7 @@ Partial Class Form98
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(260, 754)
+        Me.Label32.Location = New System.Drawing.Point(134, 46)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 70
@@ -829,7 +836,7 @@ Partial Class Form98
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(386, 754)
+        Me.Label36.Location = New System.Drawing.Point(260, 46)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 71
@@ -837,7 +844,7 @@ Partial Class Form98
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(512, 754)
+        Me.Label38.Location = New System.Drawing.Point(8, 46)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 72
@@ -845,7 +852,7 @@ Partial Class Form98
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(638, 754)
+        Me.Label39.Location = New System.Drawing.Point(134, 46)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 73
@@ -853,7 +860,7 @@ Partial Class Form98
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(764, 754)
+        Me.Label41.Location = New System.Drawing.Point(8, 72)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 74
@@ -861,7 +868,7 @@ Partial Class Form98
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(8, 780)
+        Me.Label43.Location = New System.Drawing.Point(8, 46)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 75
@@ -869,7 +876,7 @@ Partial Class Form98
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(134, 780)
+        Me.Label45.Location = New System.Drawing.Point(260, 46)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 76
@@ -879,14 +886,14 @@ Partial Class Form98
         '
         Me.GroupBox9.Location = New System.Drawing.Point(578, 8)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(200, 60)
+        Me.GroupBox9.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox9.TabIndex = 77
         Me.GroupBox9.Text = "إضافة حساب"
         Me.GroupBox9.Visible = False
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(260, 780)
+        Me.Button1.Location = New System.Drawing.Point(8, 46)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(100, 26)
         Me.Button1.TabIndex = 78
@@ -894,7 +901,7 @@ Partial Class Form98
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(366, 780)
+        Me.Label47.Location = New System.Drawing.Point(8, 52)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 79
@@ -902,7 +909,7 @@ Partial Class Form98
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(492, 780)
+        Me.Label48.Location = New System.Drawing.Point(134, 52)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 80
@@ -910,7 +917,7 @@ Partial Class Form98
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(618, 780)
+        Me.Label49.Location = New System.Drawing.Point(8, 20)
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(120, 20)
         Me.Label49.TabIndex = 81
@@ -918,7 +925,7 @@ Partial Class Form98
         '
         'Label51
         '
-        Me.Label51.Location = New System.Drawing.Point(744, 780)
+        Me.Label51.Location = New System.Drawing.Point(134, 20)
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(120, 20)
         Me.Label51.TabIndex = 82
@@ -926,7 +933,7 @@ Partial Class Form98
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(870, 780)
+        Me.Button3.Location = New System.Drawing.Point(8, 104)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.TabIndex = 83
@@ -934,7 +941,7 @@ Partial Class Form98
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(8, 812)
+        Me.Button4.Location = New System.Drawing.Point(114, 104)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.TabIndex = 84
@@ -942,7 +949,7 @@ Partial Class Form98
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(114, 812)
+        Me.Button6.Location = New System.Drawing.Point(220, 98)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(100, 26)
         Me.Button6.TabIndex = 85
@@ -950,7 +957,7 @@ Partial Class Form98
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(220, 812)
+        Me.Button7.Location = New System.Drawing.Point(114, 98)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(100, 26)
         Me.Button7.TabIndex = 86
@@ -958,7 +965,7 @@ Partial Class Form98
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(326, 812)
+        Me.Button9.Location = New System.Drawing.Point(114, 72)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(100, 26)
         Me.Button9.TabIndex = 87
@@ -966,7 +973,7 @@ Partial Class Form98
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(432, 812)
+        Me.Button11.Location = New System.Drawing.Point(8, 46)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 88
@@ -974,7 +981,7 @@ Partial Class Form98
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(538, 812)
+        Me.Button12.Location = New System.Drawing.Point(8, 199)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(100, 26)
         Me.Button12.TabIndex = 89
@@ -982,7 +989,7 @@ Partial Class Form98
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(644, 812)
+        Me.Button13.Location = New System.Drawing.Point(220, 199)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(100, 26)
         Me.Button13.TabIndex = 90
@@ -990,7 +997,7 @@ Partial Class Form98
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(750, 812)
+        Me.Button14.Location = New System.Drawing.Point(114, 199)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(100, 26)
         Me.Button14.TabIndex = 91
@@ -998,7 +1005,7 @@ Partial Class Form98
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(856, 812)
+        Me.Button15.Location = New System.Drawing.Point(8, 72)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(100, 26)
         Me.Button15.TabIndex = 92
@@ -1006,7 +1013,7 @@ Partial Class Form98
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(8, 844)
+        Me.Button16.Location = New System.Drawing.Point(114, 72)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(100, 26)
         Me.Button16.TabIndex = 93
@@ -1014,7 +1021,7 @@ Partial Class Form98
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(114, 844)
+        Me.Label76.Location = New System.Drawing.Point(134, 20)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(120, 20)
         Me.Label76.TabIndex = 94
@@ -1022,47 +1029,47 @@ Partial Class Form98
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(240, 844)
+        Me.Label15.Location = New System.Drawing.Point(240, 345)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 95
-        Me.Label15.Text = "إخفاء القائمة"
+        Me.Label15.Text = ""
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(366, 844)
+        Me.Label16.Location = New System.Drawing.Point(366, 345)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 96
-        Me.Label16.Text = "إخفاء القائمة"
+        Me.Label16.Text = ""
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(492, 844)
+        Me.Label17.Location = New System.Drawing.Point(492, 345)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 97
-        Me.Label17.Text = "إخفاء القائمة"
+        Me.Label17.Text = ""
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(618, 844)
+        Me.Label18.Location = New System.Drawing.Point(618, 345)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 98
-        Me.Label18.Text = "إخفاء القائمة"
+        Me.Label18.Text = ""
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(744, 844)
+        Me.Label19.Location = New System.Drawing.Point(744, 345)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 99
-        Me.Label19.Text = "إخفاء القائمة"
+        Me.Label19.Text = ""
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(8, 876)
+        Me.TextBox4.Location = New System.Drawing.Point(8, 345)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 100
@@ -1075,7 +1082,7 @@ Partial Class Form98
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 373)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.GroupBox5)
@@ -1099,24 +1106,24 @@ Partial Class Form98
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.ListBox4)
         Me.Controls.Add(Me.ListBox5)
-        Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.Button10)
-        Me.Controls.Add(Me.Button19)
+        Me.GroupBox5.Controls.Add(Me.Button8)
+        Me.GroupBox4.Controls.Add(Me.Button10)
+        Me.GroupBox10.Controls.Add(Me.Button19)
         Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.Button5)
+        Me.GroupBox6.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.ProgressBar1)
-        Me.Controls.Add(Me.Label75)
+        Me.GroupBox10.Controls.Add(Me.Label75)
         Me.Controls.Add(Me.DomainUpDown1)
         Me.Controls.Add(Me.Label207)
         Me.Controls.Add(Me.Label78)
         Me.Controls.Add(Me.Label79)
         Me.Controls.Add(Me.Label52)
         Me.Controls.Add(Me.Label53)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.Label55)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.Button18)
-        Me.Controls.Add(Me.Button17)
+        Me.GroupBox11.Controls.Add(Me.Label54)
+        Me.GroupBox11.Controls.Add(Me.Label55)
+        Me.GroupBox11.Controls.Add(Me.Label57)
+        Me.GroupBox11.Controls.Add(Me.Button18)
+        Me.GroupBox11.Controls.Add(Me.Button17)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.TextBox7)
         Me.Controls.Add(Me.DateTimePicker1)
@@ -1129,48 +1136,48 @@ Partial Class Form98
         Me.Controls.Add(Me.ComboBox5)
         Me.Controls.Add(Me.Label62)
         Me.Controls.Add(Me.Label14)
-        Me.Controls.Add(Me.Label25)
-        Me.Controls.Add(Me.Label34)
+        Me.GroupBox2.Controls.Add(Me.Label25)
+        Me.GroupBox5.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.ListBox6)
         Me.Controls.Add(Me.ListBox7)
         Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.Label31)
-        Me.Controls.Add(Me.Label28)
+        Me.GroupBox4.Controls.Add(Me.Label31)
+        Me.GroupBox3.Controls.Add(Me.Label28)
         Me.Controls.Add(Me.GroupBox3)
-        Me.Controls.Add(Me.Label35)
-        Me.Controls.Add(Me.Label40)
-        Me.Controls.Add(Me.Label44)
-        Me.Controls.Add(Me.Label20)
-        Me.Controls.Add(Me.Label21)
-        Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.Label23)
-        Me.Controls.Add(Me.Label24)
-        Me.Controls.Add(Me.Label26)
-        Me.Controls.Add(Me.Label29)
-        Me.Controls.Add(Me.Label32)
-        Me.Controls.Add(Me.Label36)
-        Me.Controls.Add(Me.Label38)
-        Me.Controls.Add(Me.Label39)
-        Me.Controls.Add(Me.Label41)
-        Me.Controls.Add(Me.Label43)
-        Me.Controls.Add(Me.Label45)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Label47)
-        Me.Controls.Add(Me.Label48)
-        Me.Controls.Add(Me.Label49)
-        Me.Controls.Add(Me.Label51)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.Button9)
-        Me.Controls.Add(Me.Button11)
-        Me.Controls.Add(Me.Button12)
-        Me.Controls.Add(Me.Button13)
-        Me.Controls.Add(Me.Button14)
-        Me.Controls.Add(Me.Button15)
-        Me.Controls.Add(Me.Button16)
-        Me.Controls.Add(Me.Label76)
+        Me.GroupBox5.Controls.Add(Me.Label35)
+        Me.GroupBox6.Controls.Add(Me.Label40)
+        Me.GroupBox7.Controls.Add(Me.Label44)
+        Me.GroupBox7.Controls.Add(Me.Label20)
+        Me.GroupBox7.Controls.Add(Me.Label21)
+        Me.GroupBox7.Controls.Add(Me.Label22)
+        Me.GroupBox2.Controls.Add(Me.Label23)
+        Me.GroupBox2.Controls.Add(Me.Label24)
+        Me.GroupBox2.Controls.Add(Me.Label26)
+        Me.GroupBox3.Controls.Add(Me.Label29)
+        Me.GroupBox4.Controls.Add(Me.Label32)
+        Me.GroupBox5.Controls.Add(Me.Label36)
+        Me.GroupBox6.Controls.Add(Me.Label38)
+        Me.GroupBox6.Controls.Add(Me.Label39)
+        Me.GroupBox6.Controls.Add(Me.Label41)
+        Me.GroupBox7.Controls.Add(Me.Label43)
+        Me.GroupBox7.Controls.Add(Me.Label45)
+        Me.GroupBox9.Controls.Add(Me.Button1)
+        Me.GroupBox8.Controls.Add(Me.Label47)
+        Me.GroupBox8.Controls.Add(Me.Label48)
+        Me.GroupBox9.Controls.Add(Me.Label49)
+        Me.GroupBox9.Controls.Add(Me.Label51)
+        Me.GroupBox7.Controls.Add(Me.Button3)
+        Me.GroupBox7.Controls.Add(Me.Button4)
+        Me.GroupBox6.Controls.Add(Me.Button6)
+        Me.GroupBox6.Controls.Add(Me.Button7)
+        Me.GroupBox5.Controls.Add(Me.Button9)
+        Me.GroupBox3.Controls.Add(Me.Button11)
+        Me.GroupBox2.Controls.Add(Me.Button12)
+        Me.GroupBox2.Controls.Add(Me.Button13)
+        Me.GroupBox2.Controls.Add(Me.Button14)
+        Me.GroupBox7.Controls.Add(Me.Button15)
+        Me.GroupBox7.Controls.Add(Me.Button16)
+        Me.GroupBox10.Controls.Add(Me.Label76)
         Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.Label16)
         Me.Controls.Add(Me.Label17)
