@@ -939,7 +939,7 @@ Partial Class Form101
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(626, 8)
+        Me.GroupBox23.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 80
@@ -1597,7 +1597,7 @@ Partial Class Form101
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.Label50)
-        Me.GroupBox5.Location = New System.Drawing.Point(634, 8)
+        Me.GroupBox5.Location = New System.Drawing.Point(588, 8)
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(394, 82)
         Me.GroupBox5.TabIndex = 150

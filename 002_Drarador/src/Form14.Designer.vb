@@ -1475,7 +1475,7 @@ Partial Class Form14
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(432, 943)
+        Me.ProgressBar1.Location = New System.Drawing.Point(820, 423)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)

@@ -994,7 +994,7 @@ Partial Class Form20
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(644, 402)
+        Me.ProgressBar1.Location = New System.Drawing.Point(644, 376)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Visible = False
         Me.ProgressBar1.Size = New System.Drawing.Size(150, 20)

@@ -553,7 +553,7 @@ Partial Class Form90
         'GroupBox23
         '
         Me.GroupBox23.Controls.Add(Me.Button52)
-        Me.GroupBox23.Location = New System.Drawing.Point(626, 33)
+        Me.GroupBox23.Location = New System.Drawing.Point(588, 33)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(394, 88)
         Me.GroupBox23.TabIndex = 37
