@@ -487,7 +487,7 @@ Partial Class Form87
         Me.Panel4.Controls.Add(Me.TextBox87)
         Me.Panel4.Controls.Add(Me.TextBox88)
         Me.Panel4.Controls.Add(Me.TextBox89)
-        Me.Panel4.Location = New System.Drawing.Point(8, 33)
+        Me.Panel4.Location = New System.Drawing.Point(8, 109)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(318, 84)
         Me.Panel4.TabIndex = 0
@@ -529,7 +529,7 @@ Partial Class Form87
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(332, 33)
+        Me.Label22.Location = New System.Drawing.Point(332, 109)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 1
@@ -537,7 +537,7 @@ Partial Class Form87
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(458, 33)
+        Me.Label93.Location = New System.Drawing.Point(458, 109)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 2
@@ -545,14 +545,14 @@ Partial Class Form87
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(584, 33)
+        Me.TextBox14.Location = New System.Drawing.Point(584, 109)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Size = New System.Drawing.Size(150, 20)
         Me.TextBox14.TabIndex = 3
         '
         'Label97
         '
-        Me.Label97.Location = New System.Drawing.Point(740, 33)
+        Me.Label97.Location = New System.Drawing.Point(740, 109)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(120, 20)
         Me.Label97.TabIndex = 4
@@ -560,14 +560,14 @@ Partial Class Form87
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(8, 123)
+        Me.TextBox15.Location = New System.Drawing.Point(8, 199)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 20)
         Me.TextBox15.TabIndex = 5
         '
         'Label98
         '
-        Me.Label98.Location = New System.Drawing.Point(164, 123)
+        Me.Label98.Location = New System.Drawing.Point(164, 199)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(120, 20)
         Me.Label98.TabIndex = 6
@@ -575,7 +575,7 @@ Partial Class Form87
         '
         'Label99
         '
-        Me.Label99.Location = New System.Drawing.Point(290, 123)
+        Me.Label99.Location = New System.Drawing.Point(290, 199)
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New System.Drawing.Size(120, 20)
         Me.Label99.TabIndex = 7
@@ -583,7 +583,7 @@ Partial Class Form87
         '
         'Label100
         '
-        Me.Label100.Location = New System.Drawing.Point(416, 123)
+        Me.Label100.Location = New System.Drawing.Point(416, 199)
         Me.Label100.Name = "Label100"
         Me.Label100.Size = New System.Drawing.Size(120, 20)
         Me.Label100.TabIndex = 8
@@ -591,14 +591,14 @@ Partial Class Form87
         '
         'TextBox74
         '
-        Me.TextBox74.Location = New System.Drawing.Point(542, 123)
+        Me.TextBox74.Location = New System.Drawing.Point(542, 199)
         Me.TextBox74.Name = "TextBox74"
         Me.TextBox74.Size = New System.Drawing.Size(150, 20)
         Me.TextBox74.TabIndex = 9
         '
         'Label101
         '
-        Me.Label101.Location = New System.Drawing.Point(698, 123)
+        Me.Label101.Location = New System.Drawing.Point(698, 199)
         Me.Label101.Name = "Label101"
         Me.Label101.Size = New System.Drawing.Size(120, 20)
         Me.Label101.TabIndex = 10
@@ -606,14 +606,14 @@ Partial Class Form87
         '
         'TextBox75
         '
-        Me.TextBox75.Location = New System.Drawing.Point(824, 123)
+        Me.TextBox75.Location = New System.Drawing.Point(824, 199)
         Me.TextBox75.Name = "TextBox75"
         Me.TextBox75.Size = New System.Drawing.Size(150, 20)
         Me.TextBox75.TabIndex = 11
         '
         'Label102
         '
-        Me.Label102.Location = New System.Drawing.Point(8, 149)
+        Me.Label102.Location = New System.Drawing.Point(8, 225)
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(120, 20)
         Me.Label102.TabIndex = 12
@@ -621,14 +621,14 @@ Partial Class Form87
         '
         'TextBox76
         '
-        Me.TextBox76.Location = New System.Drawing.Point(134, 149)
+        Me.TextBox76.Location = New System.Drawing.Point(134, 225)
         Me.TextBox76.Name = "TextBox76"
         Me.TextBox76.Size = New System.Drawing.Size(150, 20)
         Me.TextBox76.TabIndex = 13
         '
         'Label103
         '
-        Me.Label103.Location = New System.Drawing.Point(290, 149)
+        Me.Label103.Location = New System.Drawing.Point(290, 225)
         Me.Label103.Name = "Label103"
         Me.Label103.Size = New System.Drawing.Size(120, 20)
         Me.Label103.TabIndex = 14
@@ -636,14 +636,14 @@ Partial Class Form87
         '
         'TextBox77
         '
-        Me.TextBox77.Location = New System.Drawing.Point(416, 149)
+        Me.TextBox77.Location = New System.Drawing.Point(416, 225)
         Me.TextBox77.Name = "TextBox77"
         Me.TextBox77.Size = New System.Drawing.Size(150, 20)
         Me.TextBox77.TabIndex = 15
         '
         'Label104
         '
-        Me.Label104.Location = New System.Drawing.Point(572, 149)
+        Me.Label104.Location = New System.Drawing.Point(572, 225)
         Me.Label104.Name = "Label104"
         Me.Label104.Size = New System.Drawing.Size(120, 20)
         Me.Label104.TabIndex = 16
@@ -651,14 +651,14 @@ Partial Class Form87
         '
         'TextBox78
         '
-        Me.TextBox78.Location = New System.Drawing.Point(698, 149)
+        Me.TextBox78.Location = New System.Drawing.Point(698, 225)
         Me.TextBox78.Name = "TextBox78"
         Me.TextBox78.Size = New System.Drawing.Size(150, 20)
         Me.TextBox78.TabIndex = 17
         '
         'Label105
         '
-        Me.Label105.Location = New System.Drawing.Point(854, 149)
+        Me.Label105.Location = New System.Drawing.Point(854, 225)
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New System.Drawing.Size(120, 20)
         Me.Label105.TabIndex = 18
@@ -666,14 +666,14 @@ Partial Class Form87
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(8, 175)
+        Me.TextBox9.Location = New System.Drawing.Point(8, 251)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
         Me.TextBox9.TabIndex = 19
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(164, 175)
+        Me.Label16.Location = New System.Drawing.Point(164, 251)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 20
@@ -681,14 +681,14 @@ Partial Class Form87
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(290, 175)
+        Me.TextBox12.Location = New System.Drawing.Point(290, 251)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(150, 20)
         Me.TextBox12.TabIndex = 21
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(446, 175)
+        Me.Label19.Location = New System.Drawing.Point(446, 251)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 22
@@ -696,14 +696,14 @@ Partial Class Form87
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(572, 175)
+        Me.TextBox13.Location = New System.Drawing.Point(572, 251)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
         Me.TextBox13.TabIndex = 23
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(728, 175)
+        Me.Label20.Location = New System.Drawing.Point(728, 251)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 24
@@ -711,14 +711,14 @@ Partial Class Form87
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(8, 201)
+        Me.TextBox10.Location = New System.Drawing.Point(8, 277)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(150, 20)
         Me.TextBox10.TabIndex = 25
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(164, 201)
+        Me.Label17.Location = New System.Drawing.Point(164, 277)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 26
@@ -726,14 +726,14 @@ Partial Class Form87
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(290, 201)
+        Me.TextBox11.Location = New System.Drawing.Point(290, 277)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Size = New System.Drawing.Size(150, 20)
         Me.TextBox11.TabIndex = 27
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(446, 201)
+        Me.Label18.Location = New System.Drawing.Point(446, 277)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 28
@@ -741,7 +741,7 @@ Partial Class Form87
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(572, 201)
+        Me.Label21.Location = New System.Drawing.Point(572, 277)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 29
@@ -749,21 +749,21 @@ Partial Class Form87
         '
         'TextBox84
         '
-        Me.TextBox84.Location = New System.Drawing.Point(698, 201)
+        Me.TextBox84.Location = New System.Drawing.Point(698, 277)
         Me.TextBox84.Name = "TextBox84"
         Me.TextBox84.Size = New System.Drawing.Size(150, 20)
         Me.TextBox84.TabIndex = 30
         '
         'TextBox83
         '
-        Me.TextBox83.Location = New System.Drawing.Point(8, 227)
+        Me.TextBox83.Location = New System.Drawing.Point(8, 303)
         Me.TextBox83.Name = "TextBox83"
         Me.TextBox83.Size = New System.Drawing.Size(150, 20)
         Me.TextBox83.TabIndex = 31
         '
         'Label106
         '
-        Me.Label106.Location = New System.Drawing.Point(164, 227)
+        Me.Label106.Location = New System.Drawing.Point(164, 303)
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New System.Drawing.Size(120, 20)
         Me.Label106.TabIndex = 32
@@ -771,7 +771,7 @@ Partial Class Form87
         '
         'Label94
         '
-        Me.Label94.Location = New System.Drawing.Point(290, 227)
+        Me.Label94.Location = New System.Drawing.Point(290, 303)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(120, 20)
         Me.Label94.TabIndex = 33
@@ -779,7 +779,7 @@ Partial Class Form87
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(416, 227)
+        Me.Label95.Location = New System.Drawing.Point(416, 303)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(120, 20)
         Me.Label95.TabIndex = 34
@@ -787,14 +787,14 @@ Partial Class Form87
         '
         'TextBox82
         '
-        Me.TextBox82.Location = New System.Drawing.Point(542, 227)
+        Me.TextBox82.Location = New System.Drawing.Point(542, 303)
         Me.TextBox82.Name = "TextBox82"
         Me.TextBox82.Size = New System.Drawing.Size(150, 20)
         Me.TextBox82.TabIndex = 35
         '
         'Label96
         '
-        Me.Label96.Location = New System.Drawing.Point(698, 227)
+        Me.Label96.Location = New System.Drawing.Point(698, 303)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(120, 20)
         Me.Label96.TabIndex = 36
@@ -804,7 +804,7 @@ Partial Class Form87
         '
         Me.Panel5.Controls.Add(Me.RadioButton1)
         Me.Panel5.Controls.Add(Me.RadioButton2)
-        Me.Panel5.Location = New System.Drawing.Point(8, 253)
+        Me.Panel5.Location = New System.Drawing.Point(8, 329)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(298, 32)
         Me.Panel5.TabIndex = 37
@@ -827,7 +827,7 @@ Partial Class Form87
         '
         'Label120
         '
-        Me.Label120.Location = New System.Drawing.Point(312, 253)
+        Me.Label120.Location = New System.Drawing.Point(312, 329)
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New System.Drawing.Size(120, 20)
         Me.Label120.TabIndex = 38
@@ -835,7 +835,7 @@ Partial Class Form87
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(438, 253)
+        Me.Label8.Location = New System.Drawing.Point(438, 329)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 39
@@ -843,7 +843,7 @@ Partial Class Form87
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(564, 253)
+        Me.Label7.Location = New System.Drawing.Point(564, 329)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 40
@@ -851,7 +851,7 @@ Partial Class Form87
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(690, 253)
+        Me.Label6.Location = New System.Drawing.Point(690, 329)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 41
@@ -861,7 +861,7 @@ Partial Class Form87
         '
         Me.Panel6.Controls.Add(Me.RadioButton8)
         Me.Panel6.Controls.Add(Me.RadioButton7)
-        Me.Panel6.Location = New System.Drawing.Point(8, 291)
+        Me.Panel6.Location = New System.Drawing.Point(8, 367)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(298, 32)
         Me.Panel6.TabIndex = 42
@@ -900,7 +900,7 @@ Partial Class Form87
         Me.Panel10.Controls.Add(Me.Label125)
         Me.Panel10.Controls.Add(Me.Label56)
         Me.Panel10.Controls.Add(Me.Label55)
-        Me.Panel10.Location = New System.Drawing.Point(8, 329)
+        Me.Panel10.Location = New System.Drawing.Point(8, 405)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(948, 84)
         Me.Panel10.TabIndex = 43
@@ -1030,7 +1030,7 @@ Partial Class Form87
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(8, 419)
+        Me.RadioButton5.Location = New System.Drawing.Point(8, 495)
         Me.RadioButton5.Name = "RadioButton5"
         Me.RadioButton5.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton5.TabIndex = 44
@@ -1038,7 +1038,7 @@ Partial Class Form87
         '
         'RadioButton6
         '
-        Me.RadioButton6.Location = New System.Drawing.Point(154, 419)
+        Me.RadioButton6.Location = New System.Drawing.Point(154, 495)
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton6.TabIndex = 45
@@ -1055,7 +1055,7 @@ Partial Class Form87
         Me.Panel9.Controls.Add(Me.RadioButton3)
         Me.Panel9.Controls.Add(Me.RadioButton4)
         Me.Panel9.Controls.Add(Me.Label9)
-        Me.Panel9.Location = New System.Drawing.Point(300, 419)
+        Me.Panel9.Location = New System.Drawing.Point(300, 495)
         Me.Panel9.Name = "Panel9"
         Me.Panel9.Size = New System.Drawing.Size(580, 84)
         Me.Panel9.TabIndex = 46
@@ -1144,7 +1144,7 @@ Partial Class Form87
         Me.Panel8.Controls.Add(Me.Label51)
         Me.Panel8.Controls.Add(Me.Label53)
         Me.Panel8.Controls.Add(Me.Label54)
-        Me.Panel8.Location = New System.Drawing.Point(8, 509)
+        Me.Panel8.Location = New System.Drawing.Point(8, 585)
         Me.Panel8.Name = "Panel8"
         Me.Panel8.Size = New System.Drawing.Size(590, 84)
         Me.Panel8.TabIndex = 47
@@ -1246,7 +1246,7 @@ Partial Class Form87
         Me.Panel7.Controls.Add(Me.RadioButton57)
         Me.Panel7.Controls.Add(Me.RadioButton58)
         Me.Panel7.Controls.Add(Me.RadioButton61)
-        Me.Panel7.Location = New System.Drawing.Point(604, 509)
+        Me.Panel7.Location = New System.Drawing.Point(604, 585)
         Me.Panel7.Name = "Panel7"
         Me.Panel7.Size = New System.Drawing.Size(298, 58)
         Me.Panel7.TabIndex = 48
@@ -1279,7 +1279,7 @@ Partial Class Form87
         '
         Me.Panel23.Controls.Add(Me.RadioButton33)
         Me.Panel23.Controls.Add(Me.RadioButton34)
-        Me.Panel23.Location = New System.Drawing.Point(8, 599)
+        Me.Panel23.Location = New System.Drawing.Point(8, 675)
         Me.Panel23.Name = "Panel23"
         Me.Panel23.Size = New System.Drawing.Size(298, 32)
         Me.Panel23.TabIndex = 49
@@ -1304,7 +1304,7 @@ Partial Class Form87
         '
         Me.Panel15.Controls.Add(Me.RadioButton17)
         Me.Panel15.Controls.Add(Me.RadioButton18)
-        Me.Panel15.Location = New System.Drawing.Point(312, 599)
+        Me.Panel15.Location = New System.Drawing.Point(312, 675)
         Me.Panel15.Name = "Panel15"
         Me.Panel15.Size = New System.Drawing.Size(298, 32)
         Me.Panel15.TabIndex = 50
@@ -1329,7 +1329,7 @@ Partial Class Form87
         '
         Me.Panel24.Controls.Add(Me.RadioButton35)
         Me.Panel24.Controls.Add(Me.RadioButton36)
-        Me.Panel24.Location = New System.Drawing.Point(616, 599)
+        Me.Panel24.Location = New System.Drawing.Point(616, 675)
         Me.Panel24.Name = "Panel24"
         Me.Panel24.Size = New System.Drawing.Size(298, 32)
         Me.Panel24.TabIndex = 51
@@ -1354,7 +1354,7 @@ Partial Class Form87
         '
         Me.Panel14.Controls.Add(Me.RadioButton15)
         Me.Panel14.Controls.Add(Me.RadioButton16)
-        Me.Panel14.Location = New System.Drawing.Point(8, 637)
+        Me.Panel14.Location = New System.Drawing.Point(8, 713)
         Me.Panel14.Name = "Panel14"
         Me.Panel14.Size = New System.Drawing.Size(298, 32)
         Me.Panel14.TabIndex = 52
@@ -1379,7 +1379,7 @@ Partial Class Form87
         '
         Me.Panel25.Controls.Add(Me.RadioButton37)
         Me.Panel25.Controls.Add(Me.RadioButton38)
-        Me.Panel25.Location = New System.Drawing.Point(312, 637)
+        Me.Panel25.Location = New System.Drawing.Point(312, 713)
         Me.Panel25.Name = "Panel25"
         Me.Panel25.Size = New System.Drawing.Size(298, 32)
         Me.Panel25.TabIndex = 53
@@ -1404,7 +1404,7 @@ Partial Class Form87
         '
         Me.Panel16.Controls.Add(Me.RadioButton19)
         Me.Panel16.Controls.Add(Me.RadioButton20)
-        Me.Panel16.Location = New System.Drawing.Point(616, 637)
+        Me.Panel16.Location = New System.Drawing.Point(616, 713)
         Me.Panel16.Name = "Panel16"
         Me.Panel16.Size = New System.Drawing.Size(298, 32)
         Me.Panel16.TabIndex = 54
@@ -1429,7 +1429,7 @@ Partial Class Form87
         '
         Me.Panel26.Controls.Add(Me.RadioButton39)
         Me.Panel26.Controls.Add(Me.RadioButton40)
-        Me.Panel26.Location = New System.Drawing.Point(8, 675)
+        Me.Panel26.Location = New System.Drawing.Point(8, 751)
         Me.Panel26.Name = "Panel26"
         Me.Panel26.Size = New System.Drawing.Size(298, 32)
         Me.Panel26.TabIndex = 55
@@ -1454,7 +1454,7 @@ Partial Class Form87
         '
         Me.Panel13.Controls.Add(Me.RadioButton13)
         Me.Panel13.Controls.Add(Me.RadioButton14)
-        Me.Panel13.Location = New System.Drawing.Point(312, 675)
+        Me.Panel13.Location = New System.Drawing.Point(312, 751)
         Me.Panel13.Name = "Panel13"
         Me.Panel13.Size = New System.Drawing.Size(298, 32)
         Me.Panel13.TabIndex = 56
@@ -1479,7 +1479,7 @@ Partial Class Form87
         '
         Me.Panel17.Controls.Add(Me.RadioButton21)
         Me.Panel17.Controls.Add(Me.RadioButton22)
-        Me.Panel17.Location = New System.Drawing.Point(616, 675)
+        Me.Panel17.Location = New System.Drawing.Point(616, 751)
         Me.Panel17.Name = "Panel17"
         Me.Panel17.Size = New System.Drawing.Size(298, 32)
         Me.Panel17.TabIndex = 57
@@ -1504,7 +1504,7 @@ Partial Class Form87
         '
         Me.Panel12.Controls.Add(Me.RadioButton59)
         Me.Panel12.Controls.Add(Me.RadioButton60)
-        Me.Panel12.Location = New System.Drawing.Point(8, 713)
+        Me.Panel12.Location = New System.Drawing.Point(8, 789)
         Me.Panel12.Name = "Panel12"
         Me.Panel12.Size = New System.Drawing.Size(298, 32)
         Me.Panel12.TabIndex = 58
@@ -1529,7 +1529,7 @@ Partial Class Form87
         '
         Me.Panel18.Controls.Add(Me.RadioButton23)
         Me.Panel18.Controls.Add(Me.RadioButton24)
-        Me.Panel18.Location = New System.Drawing.Point(312, 713)
+        Me.Panel18.Location = New System.Drawing.Point(312, 789)
         Me.Panel18.Name = "Panel18"
         Me.Panel18.Size = New System.Drawing.Size(298, 32)
         Me.Panel18.TabIndex = 59
@@ -1554,7 +1554,7 @@ Partial Class Form87
         '
         Me.Panel11.Controls.Add(Me.RadioButton42)
         Me.Panel11.Controls.Add(Me.RadioButton41)
-        Me.Panel11.Location = New System.Drawing.Point(616, 713)
+        Me.Panel11.Location = New System.Drawing.Point(616, 789)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Size = New System.Drawing.Size(298, 32)
         Me.Panel11.TabIndex = 60
@@ -1579,7 +1579,7 @@ Partial Class Form87
         '
         Me.Panel19.Controls.Add(Me.RadioButton25)
         Me.Panel19.Controls.Add(Me.RadioButton26)
-        Me.Panel19.Location = New System.Drawing.Point(8, 751)
+        Me.Panel19.Location = New System.Drawing.Point(8, 827)
         Me.Panel19.Name = "Panel19"
         Me.Panel19.Size = New System.Drawing.Size(298, 32)
         Me.Panel19.TabIndex = 61
@@ -1602,7 +1602,7 @@ Partial Class Form87
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(312, 751)
+        Me.Label40.Location = New System.Drawing.Point(312, 827)
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(120, 20)
         Me.Label40.TabIndex = 62
@@ -1610,14 +1610,14 @@ Partial Class Form87
         '
         'TextBox33
         '
-        Me.TextBox33.Location = New System.Drawing.Point(438, 751)
+        Me.TextBox33.Location = New System.Drawing.Point(438, 827)
         Me.TextBox33.Name = "TextBox33"
         Me.TextBox33.Size = New System.Drawing.Size(150, 20)
         Me.TextBox33.TabIndex = 63
         '
         'Label42
         '
-        Me.Label42.Location = New System.Drawing.Point(594, 751)
+        Me.Label42.Location = New System.Drawing.Point(594, 827)
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(120, 20)
         Me.Label42.TabIndex = 64
@@ -1625,14 +1625,14 @@ Partial Class Form87
         '
         'TextBox34
         '
-        Me.TextBox34.Location = New System.Drawing.Point(720, 751)
+        Me.TextBox34.Location = New System.Drawing.Point(720, 827)
         Me.TextBox34.Name = "TextBox34"
         Me.TextBox34.Size = New System.Drawing.Size(150, 20)
         Me.TextBox34.TabIndex = 65
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(8, 789)
+        Me.Label43.Location = New System.Drawing.Point(8, 865)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(120, 20)
         Me.Label43.TabIndex = 66
@@ -1640,14 +1640,14 @@ Partial Class Form87
         '
         'TextBox35
         '
-        Me.TextBox35.Location = New System.Drawing.Point(134, 789)
+        Me.TextBox35.Location = New System.Drawing.Point(134, 865)
         Me.TextBox35.Name = "TextBox35"
         Me.TextBox35.Size = New System.Drawing.Size(150, 20)
         Me.TextBox35.TabIndex = 67
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(290, 789)
+        Me.Label44.Location = New System.Drawing.Point(290, 865)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 68
@@ -1655,14 +1655,14 @@ Partial Class Form87
         '
         'TextBox36
         '
-        Me.TextBox36.Location = New System.Drawing.Point(416, 789)
+        Me.TextBox36.Location = New System.Drawing.Point(416, 865)
         Me.TextBox36.Name = "TextBox36"
         Me.TextBox36.Size = New System.Drawing.Size(150, 20)
         Me.TextBox36.TabIndex = 69
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(572, 789)
+        Me.Label45.Location = New System.Drawing.Point(572, 865)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 70
@@ -1670,7 +1670,7 @@ Partial Class Form87
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(698, 789)
+        Me.Label41.Location = New System.Drawing.Point(698, 865)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(120, 20)
         Me.Label41.TabIndex = 71
@@ -1680,7 +1680,7 @@ Partial Class Form87
         '
         Me.Panel2.Controls.Add(Me.RadioButton11)
         Me.Panel2.Controls.Add(Me.RadioButton12)
-        Me.Panel2.Location = New System.Drawing.Point(8, 815)
+        Me.Panel2.Location = New System.Drawing.Point(8, 891)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(298, 32)
         Me.Panel2.TabIndex = 72
@@ -1703,21 +1703,21 @@ Partial Class Form87
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(312, 815)
+        Me.TextBox39.Location = New System.Drawing.Point(312, 891)
         Me.TextBox39.Name = "TextBox39"
         Me.TextBox39.Size = New System.Drawing.Size(150, 20)
         Me.TextBox39.TabIndex = 73
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(468, 815)
+        Me.TextBox40.Location = New System.Drawing.Point(468, 891)
         Me.TextBox40.Name = "TextBox40"
         Me.TextBox40.Size = New System.Drawing.Size(150, 20)
         Me.TextBox40.TabIndex = 74
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(624, 815)
+        Me.Label50.Location = New System.Drawing.Point(624, 891)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(120, 20)
         Me.Label50.TabIndex = 75
@@ -1725,14 +1725,14 @@ Partial Class Form87
         '
         'TextBox51
         '
-        Me.TextBox51.Location = New System.Drawing.Point(750, 815)
+        Me.TextBox51.Location = New System.Drawing.Point(750, 891)
         Me.TextBox51.Name = "TextBox51"
         Me.TextBox51.Size = New System.Drawing.Size(150, 20)
         Me.TextBox51.TabIndex = 76
         '
         'Label63
         '
-        Me.Label63.Location = New System.Drawing.Point(8, 853)
+        Me.Label63.Location = New System.Drawing.Point(8, 929)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(120, 20)
         Me.Label63.TabIndex = 77
@@ -1740,14 +1740,14 @@ Partial Class Form87
         '
         'TextBox52
         '
-        Me.TextBox52.Location = New System.Drawing.Point(134, 853)
+        Me.TextBox52.Location = New System.Drawing.Point(134, 929)
         Me.TextBox52.Name = "TextBox52"
         Me.TextBox52.Size = New System.Drawing.Size(150, 20)
         Me.TextBox52.TabIndex = 78
         '
         'Label64
         '
-        Me.Label64.Location = New System.Drawing.Point(290, 853)
+        Me.Label64.Location = New System.Drawing.Point(290, 929)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(120, 20)
         Me.Label64.TabIndex = 79
@@ -1755,14 +1755,14 @@ Partial Class Form87
         '
         'TextBox53
         '
-        Me.TextBox53.Location = New System.Drawing.Point(416, 853)
+        Me.TextBox53.Location = New System.Drawing.Point(416, 929)
         Me.TextBox53.Name = "TextBox53"
         Me.TextBox53.Size = New System.Drawing.Size(150, 20)
         Me.TextBox53.TabIndex = 80
         '
         'Label65
         '
-        Me.Label65.Location = New System.Drawing.Point(572, 853)
+        Me.Label65.Location = New System.Drawing.Point(572, 929)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(120, 20)
         Me.Label65.TabIndex = 81
@@ -1770,14 +1770,14 @@ Partial Class Form87
         '
         'TextBox54
         '
-        Me.TextBox54.Location = New System.Drawing.Point(698, 853)
+        Me.TextBox54.Location = New System.Drawing.Point(698, 929)
         Me.TextBox54.Name = "TextBox54"
         Me.TextBox54.Size = New System.Drawing.Size(150, 20)
         Me.TextBox54.TabIndex = 82
         '
         'Label66
         '
-        Me.Label66.Location = New System.Drawing.Point(854, 853)
+        Me.Label66.Location = New System.Drawing.Point(854, 929)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(120, 20)
         Me.Label66.TabIndex = 83
@@ -1785,14 +1785,14 @@ Partial Class Form87
         '
         'TextBox55
         '
-        Me.TextBox55.Location = New System.Drawing.Point(8, 879)
+        Me.TextBox55.Location = New System.Drawing.Point(8, 955)
         Me.TextBox55.Name = "TextBox55"
         Me.TextBox55.Size = New System.Drawing.Size(150, 20)
         Me.TextBox55.TabIndex = 84
         '
         'Label67
         '
-        Me.Label67.Location = New System.Drawing.Point(164, 879)
+        Me.Label67.Location = New System.Drawing.Point(164, 955)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(120, 20)
         Me.Label67.TabIndex = 85
@@ -1800,14 +1800,14 @@ Partial Class Form87
         '
         'TextBox56
         '
-        Me.TextBox56.Location = New System.Drawing.Point(290, 879)
+        Me.TextBox56.Location = New System.Drawing.Point(290, 955)
         Me.TextBox56.Name = "TextBox56"
         Me.TextBox56.Size = New System.Drawing.Size(150, 20)
         Me.TextBox56.TabIndex = 86
         '
         'Label68
         '
-        Me.Label68.Location = New System.Drawing.Point(446, 879)
+        Me.Label68.Location = New System.Drawing.Point(446, 955)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(120, 20)
         Me.Label68.TabIndex = 87
@@ -1882,7 +1882,7 @@ Partial Class Form87
         Me.Panel3.Controls.Add(Me.TextBox2)
         Me.Panel3.Controls.Add(Me.TextBox4)
         Me.Panel3.Controls.Add(Me.TextBox3)
-        Me.Panel3.Location = New System.Drawing.Point(8, 905)
+        Me.Panel3.Location = New System.Drawing.Point(8, 981)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(948, 292)
         Me.Panel3.TabIndex = 88
@@ -2394,14 +2394,14 @@ Partial Class Form87
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(8, 1203)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 1279)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 89
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(164, 1203)
+        Me.Label1.Location = New System.Drawing.Point(164, 1279)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 90
@@ -2409,7 +2409,7 @@ Partial Class Form87
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(290, 1203)
+        Me.Label2.Location = New System.Drawing.Point(290, 1279)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 20)
         Me.Label2.TabIndex = 91
@@ -2418,7 +2418,7 @@ Partial Class Form87
         'ComboBox2
         '
         Me.ComboBox2.Items.AddRange(New Object() {"عرض الكل"})
-        Me.ComboBox2.Location = New System.Drawing.Point(416, 1203)
+        Me.ComboBox2.Location = New System.Drawing.Point(416, 1279)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox2.TabIndex = 92
@@ -2428,7 +2428,7 @@ Partial Class Form87
         Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader1, Me.ColumnHeader2})
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(8, 1230)
+        Me.ListView1.Location = New System.Drawing.Point(8, 1306)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.Size = New System.Drawing.Size(450, 150)
         Me.ListView1.TabIndex = 93
@@ -2462,7 +2462,7 @@ Partial Class Form87
         Me.TabControl1.Controls.Add(Me.TabPage5)
         Me.TabControl1.Controls.Add(Me.TabPage6)
         Me.TabControl1.Controls.Add(Me.TabPage7)
-        Me.TabControl1.Location = New System.Drawing.Point(8, 1386)
+        Me.TabControl1.Location = New System.Drawing.Point(8, 33)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.Size = New System.Drawing.Size(962, 70)
         Me.TabControl1.TabIndex = 94
@@ -2539,14 +2539,14 @@ Partial Class Form87
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 1462)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 1538)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 95
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(164, 1462)
+        Me.Label5.Location = New System.Drawing.Point(164, 1538)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 96
@@ -2554,7 +2554,7 @@ Partial Class Form87
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(290, 1462)
+        Me.Label3.Location = New System.Drawing.Point(290, 1538)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 97
@@ -2563,14 +2563,14 @@ Partial Class Form87
         'ComboBox3
         '
         Me.ComboBox3.Items.AddRange(New Object() {"جديد"})
-        Me.ComboBox3.Location = New System.Drawing.Point(416, 1462)
+        Me.ComboBox3.Location = New System.Drawing.Point(416, 1538)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox3.TabIndex = 98
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(572, 1462)
+        Me.Label4.Location = New System.Drawing.Point(572, 1538)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 99
@@ -2578,98 +2578,98 @@ Partial Class Form87
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(698, 1462)
+        Me.ComboBox4.Location = New System.Drawing.Point(698, 1538)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox4.TabIndex = 100
         '
         'PictureBox11
         '
-        Me.PictureBox11.Location = New System.Drawing.Point(854, 1462)
+        Me.PictureBox11.Location = New System.Drawing.Point(854, 1538)
         Me.PictureBox11.Name = "PictureBox11"
         Me.PictureBox11.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox11.TabIndex = 101
         '
         'PictureBox7
         '
-        Me.PictureBox7.Location = New System.Drawing.Point(8, 1548)
+        Me.PictureBox7.Location = New System.Drawing.Point(8, 1624)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox7.TabIndex = 102
         '
         'PictureBox8
         '
-        Me.PictureBox8.Location = New System.Drawing.Point(114, 1548)
+        Me.PictureBox8.Location = New System.Drawing.Point(114, 1624)
         Me.PictureBox8.Name = "PictureBox8"
         Me.PictureBox8.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox8.TabIndex = 103
         '
         'PictureBox9
         '
-        Me.PictureBox9.Location = New System.Drawing.Point(220, 1548)
+        Me.PictureBox9.Location = New System.Drawing.Point(220, 1624)
         Me.PictureBox9.Name = "PictureBox9"
         Me.PictureBox9.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox9.TabIndex = 104
         '
         'PictureBox10
         '
-        Me.PictureBox10.Location = New System.Drawing.Point(326, 1548)
+        Me.PictureBox10.Location = New System.Drawing.Point(326, 1624)
         Me.PictureBox10.Name = "PictureBox10"
         Me.PictureBox10.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox10.TabIndex = 105
         '
         'PictureBox5
         '
-        Me.PictureBox5.Location = New System.Drawing.Point(432, 1548)
+        Me.PictureBox5.Location = New System.Drawing.Point(432, 1624)
         Me.PictureBox5.Name = "PictureBox5"
         Me.PictureBox5.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox5.TabIndex = 106
         '
         'PictureBox4
         '
-        Me.PictureBox4.Location = New System.Drawing.Point(538, 1548)
+        Me.PictureBox4.Location = New System.Drawing.Point(538, 1624)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox4.TabIndex = 107
         '
         'PictureBox3
         '
-        Me.PictureBox3.Location = New System.Drawing.Point(644, 1548)
+        Me.PictureBox3.Location = New System.Drawing.Point(644, 1624)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox3.TabIndex = 108
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(750, 1548)
+        Me.PictureBox2.Location = New System.Drawing.Point(750, 1624)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox2.TabIndex = 109
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(856, 1548)
+        Me.PictureBox1.Location = New System.Drawing.Point(856, 1624)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox1.TabIndex = 110
         '
         'Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(8, 1634)
+        Me.Panel1.Location = New System.Drawing.Point(8, 1710)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(200, 40)
         Me.Panel1.TabIndex = 111
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(214, 1634)
+        Me.TextBox17.Location = New System.Drawing.Point(214, 1710)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(150, 20)
         Me.TextBox17.TabIndex = 112
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(370, 1634)
+        Me.Label23.Location = New System.Drawing.Point(370, 1710)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 113
@@ -2677,14 +2677,14 @@ Partial Class Form87
         '
         'TextBox23
         '
-        Me.TextBox23.Location = New System.Drawing.Point(496, 1634)
+        Me.TextBox23.Location = New System.Drawing.Point(496, 1710)
         Me.TextBox23.Name = "TextBox23"
         Me.TextBox23.Size = New System.Drawing.Size(150, 20)
         Me.TextBox23.TabIndex = 114
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(652, 1634)
+        Me.Label29.Location = New System.Drawing.Point(652, 1710)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(120, 20)
         Me.Label29.TabIndex = 115
@@ -2692,14 +2692,14 @@ Partial Class Form87
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(778, 1634)
+        Me.TextBox22.Location = New System.Drawing.Point(778, 1710)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(150, 20)
         Me.TextBox22.TabIndex = 116
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(8, 1680)
+        Me.Label28.Location = New System.Drawing.Point(8, 1756)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(120, 20)
         Me.Label28.TabIndex = 117
@@ -2707,14 +2707,14 @@ Partial Class Form87
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(134, 1680)
+        Me.TextBox21.Location = New System.Drawing.Point(134, 1756)
         Me.TextBox21.Name = "TextBox21"
         Me.TextBox21.Size = New System.Drawing.Size(150, 20)
         Me.TextBox21.TabIndex = 118
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(290, 1680)
+        Me.Label27.Location = New System.Drawing.Point(290, 1756)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 119
@@ -2722,14 +2722,14 @@ Partial Class Form87
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(416, 1680)
+        Me.TextBox20.Location = New System.Drawing.Point(416, 1756)
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.Size = New System.Drawing.Size(150, 20)
         Me.TextBox20.TabIndex = 120
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(572, 1680)
+        Me.Label26.Location = New System.Drawing.Point(572, 1756)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 121
@@ -2737,14 +2737,14 @@ Partial Class Form87
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(698, 1680)
+        Me.TextBox19.Location = New System.Drawing.Point(698, 1756)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(150, 20)
         Me.TextBox19.TabIndex = 122
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(854, 1680)
+        Me.Label25.Location = New System.Drawing.Point(854, 1756)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 123
@@ -2752,14 +2752,14 @@ Partial Class Form87
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(8, 1706)
+        Me.TextBox18.Location = New System.Drawing.Point(8, 1782)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(150, 20)
         Me.TextBox18.TabIndex = 124
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(164, 1706)
+        Me.Label24.Location = New System.Drawing.Point(164, 1782)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 125
@@ -2767,14 +2767,14 @@ Partial Class Form87
         '
         'TextBox31
         '
-        Me.TextBox31.Location = New System.Drawing.Point(290, 1706)
+        Me.TextBox31.Location = New System.Drawing.Point(290, 1782)
         Me.TextBox31.Name = "TextBox31"
         Me.TextBox31.Size = New System.Drawing.Size(150, 20)
         Me.TextBox31.TabIndex = 126
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(446, 1706)
+        Me.Label38.Location = New System.Drawing.Point(446, 1782)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(120, 20)
         Me.Label38.TabIndex = 127
@@ -2782,14 +2782,14 @@ Partial Class Form87
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(572, 1706)
+        Me.TextBox30.Location = New System.Drawing.Point(572, 1782)
         Me.TextBox30.Name = "TextBox30"
         Me.TextBox30.Size = New System.Drawing.Size(150, 20)
         Me.TextBox30.TabIndex = 128
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(728, 1706)
+        Me.Label36.Location = New System.Drawing.Point(728, 1782)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 129
@@ -2797,14 +2797,14 @@ Partial Class Form87
         '
         'TextBox29
         '
-        Me.TextBox29.Location = New System.Drawing.Point(8, 1732)
+        Me.TextBox29.Location = New System.Drawing.Point(8, 1808)
         Me.TextBox29.Name = "TextBox29"
         Me.TextBox29.Size = New System.Drawing.Size(150, 20)
         Me.TextBox29.TabIndex = 130
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(164, 1732)
+        Me.Label35.Location = New System.Drawing.Point(164, 1808)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(120, 20)
         Me.Label35.TabIndex = 131
@@ -2812,14 +2812,14 @@ Partial Class Form87
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(290, 1732)
+        Me.TextBox28.Location = New System.Drawing.Point(290, 1808)
         Me.TextBox28.Name = "TextBox28"
         Me.TextBox28.Size = New System.Drawing.Size(150, 20)
         Me.TextBox28.TabIndex = 132
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(446, 1732)
+        Me.Label34.Location = New System.Drawing.Point(446, 1808)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(120, 20)
         Me.Label34.TabIndex = 133
@@ -2827,14 +2827,14 @@ Partial Class Form87
         '
         'TextBox27
         '
-        Me.TextBox27.Location = New System.Drawing.Point(572, 1732)
+        Me.TextBox27.Location = New System.Drawing.Point(572, 1808)
         Me.TextBox27.Name = "TextBox27"
         Me.TextBox27.Size = New System.Drawing.Size(150, 20)
         Me.TextBox27.TabIndex = 134
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(728, 1732)
+        Me.Label33.Location = New System.Drawing.Point(728, 1808)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 135
@@ -2842,14 +2842,14 @@ Partial Class Form87
         '
         'TextBox26
         '
-        Me.TextBox26.Location = New System.Drawing.Point(8, 1758)
+        Me.TextBox26.Location = New System.Drawing.Point(8, 1834)
         Me.TextBox26.Name = "TextBox26"
         Me.TextBox26.Size = New System.Drawing.Size(150, 20)
         Me.TextBox26.TabIndex = 136
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(164, 1758)
+        Me.Label32.Location = New System.Drawing.Point(164, 1834)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 137
@@ -2857,14 +2857,14 @@ Partial Class Form87
         '
         'TextBox25
         '
-        Me.TextBox25.Location = New System.Drawing.Point(290, 1758)
+        Me.TextBox25.Location = New System.Drawing.Point(290, 1834)
         Me.TextBox25.Name = "TextBox25"
         Me.TextBox25.Size = New System.Drawing.Size(150, 20)
         Me.TextBox25.TabIndex = 138
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(446, 1758)
+        Me.Label31.Location = New System.Drawing.Point(446, 1834)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(120, 20)
         Me.Label31.TabIndex = 139
@@ -2872,14 +2872,14 @@ Partial Class Form87
         '
         'TextBox24
         '
-        Me.TextBox24.Location = New System.Drawing.Point(572, 1758)
+        Me.TextBox24.Location = New System.Drawing.Point(572, 1834)
         Me.TextBox24.Name = "TextBox24"
         Me.TextBox24.Size = New System.Drawing.Size(150, 20)
         Me.TextBox24.TabIndex = 140
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(728, 1758)
+        Me.Label30.Location = New System.Drawing.Point(728, 1834)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 141
@@ -2887,7 +2887,7 @@ Partial Class Form87
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(854, 1758)
+        Me.Label37.Location = New System.Drawing.Point(854, 1834)
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(120, 20)
         Me.Label37.TabIndex = 142
@@ -2895,14 +2895,14 @@ Partial Class Form87
         '
         'TextBox32
         '
-        Me.TextBox32.Location = New System.Drawing.Point(8, 1784)
+        Me.TextBox32.Location = New System.Drawing.Point(8, 1860)
         Me.TextBox32.Name = "TextBox32"
         Me.TextBox32.Size = New System.Drawing.Size(150, 20)
         Me.TextBox32.TabIndex = 143
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(164, 1784)
+        Me.Label39.Location = New System.Drawing.Point(164, 1860)
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(120, 20)
         Me.Label39.TabIndex = 144
@@ -2912,7 +2912,7 @@ Partial Class Form87
         '
         Me.Panel20.Controls.Add(Me.RadioButton27)
         Me.Panel20.Controls.Add(Me.RadioButton28)
-        Me.Panel20.Location = New System.Drawing.Point(290, 1784)
+        Me.Panel20.Location = New System.Drawing.Point(290, 1860)
         Me.Panel20.Name = "Panel20"
         Me.Panel20.Size = New System.Drawing.Size(298, 32)
         Me.Panel20.TabIndex = 145
@@ -2937,7 +2937,7 @@ Partial Class Form87
         '
         Me.Panel21.Controls.Add(Me.RadioButton29)
         Me.Panel21.Controls.Add(Me.RadioButton30)
-        Me.Panel21.Location = New System.Drawing.Point(594, 1784)
+        Me.Panel21.Location = New System.Drawing.Point(594, 1860)
         Me.Panel21.Name = "Panel21"
         Me.Panel21.Size = New System.Drawing.Size(298, 32)
         Me.Panel21.TabIndex = 146
@@ -2962,7 +2962,7 @@ Partial Class Form87
         '
         Me.Panel22.Controls.Add(Me.RadioButton31)
         Me.Panel22.Controls.Add(Me.RadioButton32)
-        Me.Panel22.Location = New System.Drawing.Point(8, 1822)
+        Me.Panel22.Location = New System.Drawing.Point(8, 1898)
         Me.Panel22.Name = "Panel22"
         Me.Panel22.Size = New System.Drawing.Size(298, 32)
         Me.Panel22.TabIndex = 147
@@ -3018,7 +3018,7 @@ Partial Class Form87
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(312, 1822)
+        Me.Label10.Location = New System.Drawing.Point(312, 1898)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 149
@@ -3026,7 +3026,7 @@ Partial Class Form87
         '
         'Label135
         '
-        Me.Label135.Location = New System.Drawing.Point(438, 1822)
+        Me.Label135.Location = New System.Drawing.Point(438, 1898)
         Me.Label135.Name = "Label135"
         Me.Label135.Size = New System.Drawing.Size(120, 20)
         Me.Label135.TabIndex = 150
@@ -3034,7 +3034,7 @@ Partial Class Form87
         '
         'Label136
         '
-        Me.Label136.Location = New System.Drawing.Point(564, 1822)
+        Me.Label136.Location = New System.Drawing.Point(564, 1898)
         Me.Label136.Name = "Label136"
         Me.Label136.Size = New System.Drawing.Size(120, 20)
         Me.Label136.TabIndex = 151
@@ -3042,7 +3042,7 @@ Partial Class Form87
         '
         'Label133
         '
-        Me.Label133.Location = New System.Drawing.Point(690, 1822)
+        Me.Label133.Location = New System.Drawing.Point(690, 1898)
         Me.Label133.Name = "Label133"
         Me.Label133.Size = New System.Drawing.Size(120, 20)
         Me.Label133.TabIndex = 152
@@ -3050,7 +3050,7 @@ Partial Class Form87
         '
         'Label134
         '
-        Me.Label134.Location = New System.Drawing.Point(816, 1822)
+        Me.Label134.Location = New System.Drawing.Point(816, 1898)
         Me.Label134.Name = "Label134"
         Me.Label134.Size = New System.Drawing.Size(120, 20)
         Me.Label134.TabIndex = 153
@@ -3058,7 +3058,7 @@ Partial Class Form87
         '
         'Label131
         '
-        Me.Label131.Location = New System.Drawing.Point(8, 1860)
+        Me.Label131.Location = New System.Drawing.Point(8, 1936)
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New System.Drawing.Size(120, 20)
         Me.Label131.TabIndex = 154
@@ -3066,7 +3066,7 @@ Partial Class Form87
         '
         'Label132
         '
-        Me.Label132.Location = New System.Drawing.Point(134, 1860)
+        Me.Label132.Location = New System.Drawing.Point(134, 1936)
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New System.Drawing.Size(120, 20)
         Me.Label132.TabIndex = 155
@@ -3074,7 +3074,7 @@ Partial Class Form87
         '
         'Label127
         '
-        Me.Label127.Location = New System.Drawing.Point(260, 1860)
+        Me.Label127.Location = New System.Drawing.Point(260, 1936)
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New System.Drawing.Size(120, 20)
         Me.Label127.TabIndex = 156
@@ -3082,7 +3082,7 @@ Partial Class Form87
         '
         'Label130
         '
-        Me.Label130.Location = New System.Drawing.Point(386, 1860)
+        Me.Label130.Location = New System.Drawing.Point(386, 1936)
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New System.Drawing.Size(120, 20)
         Me.Label130.TabIndex = 157
@@ -3090,7 +3090,7 @@ Partial Class Form87
         '
         'Label116
         '
-        Me.Label116.Location = New System.Drawing.Point(512, 1860)
+        Me.Label116.Location = New System.Drawing.Point(512, 1936)
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New System.Drawing.Size(120, 20)
         Me.Label116.TabIndex = 158
@@ -3098,7 +3098,7 @@ Partial Class Form87
         '
         'Label117
         '
-        Me.Label117.Location = New System.Drawing.Point(638, 1860)
+        Me.Label117.Location = New System.Drawing.Point(638, 1936)
         Me.Label117.Name = "Label117"
         Me.Label117.Size = New System.Drawing.Size(120, 20)
         Me.Label117.TabIndex = 159
@@ -3106,7 +3106,7 @@ Partial Class Form87
         '
         'Label114
         '
-        Me.Label114.Location = New System.Drawing.Point(764, 1860)
+        Me.Label114.Location = New System.Drawing.Point(764, 1936)
         Me.Label114.Name = "Label114"
         Me.Label114.Size = New System.Drawing.Size(120, 20)
         Me.Label114.TabIndex = 160
@@ -3114,7 +3114,7 @@ Partial Class Form87
         '
         'Label115
         '
-        Me.Label115.Location = New System.Drawing.Point(8, 1886)
+        Me.Label115.Location = New System.Drawing.Point(8, 1962)
         Me.Label115.Name = "Label115"
         Me.Label115.Size = New System.Drawing.Size(120, 20)
         Me.Label115.TabIndex = 161
@@ -3122,7 +3122,7 @@ Partial Class Form87
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(134, 1886)
+        Me.Label13.Location = New System.Drawing.Point(134, 1962)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 162
@@ -3130,7 +3130,7 @@ Partial Class Form87
         '
         'Label113
         '
-        Me.Label113.Location = New System.Drawing.Point(260, 1886)
+        Me.Label113.Location = New System.Drawing.Point(260, 1962)
         Me.Label113.Name = "Label113"
         Me.Label113.Size = New System.Drawing.Size(120, 20)
         Me.Label113.TabIndex = 163
@@ -3138,7 +3138,7 @@ Partial Class Form87
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(386, 1886)
+        Me.Label11.Location = New System.Drawing.Point(386, 1962)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 164
@@ -3146,7 +3146,7 @@ Partial Class Form87
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(512, 1886)
+        Me.Label12.Location = New System.Drawing.Point(512, 1962)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 165
@@ -3154,7 +3154,7 @@ Partial Class Form87
         '
         'Label126
         '
-        Me.Label126.Location = New System.Drawing.Point(638, 1886)
+        Me.Label126.Location = New System.Drawing.Point(638, 1962)
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New System.Drawing.Size(120, 20)
         Me.Label126.TabIndex = 166
@@ -3169,7 +3169,7 @@ Partial Class Form87
         '
         'Label137
         '
-        Me.Label137.Location = New System.Drawing.Point(764, 1886)
+        Me.Label137.Location = New System.Drawing.Point(764, 1962)
         Me.Label137.Name = "Label137"
         Me.Label137.Size = New System.Drawing.Size(120, 20)
         Me.Label137.TabIndex = 168
@@ -3177,7 +3177,7 @@ Partial Class Form87
         '
         'Label138
         '
-        Me.Label138.Location = New System.Drawing.Point(8, 1912)
+        Me.Label138.Location = New System.Drawing.Point(8, 1988)
         Me.Label138.Name = "Label138"
         Me.Label138.Size = New System.Drawing.Size(120, 20)
         Me.Label138.TabIndex = 169
@@ -3185,7 +3185,7 @@ Partial Class Form87
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(134, 1912)
+        Me.CheckBox1.Location = New System.Drawing.Point(134, 1988)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 170
@@ -3193,7 +3193,7 @@ Partial Class Form87
         '
         'Label139
         '
-        Me.Label139.Location = New System.Drawing.Point(280, 1912)
+        Me.Label139.Location = New System.Drawing.Point(280, 1988)
         Me.Label139.Name = "Label139"
         Me.Label139.Size = New System.Drawing.Size(120, 20)
         Me.Label139.TabIndex = 171
@@ -3201,7 +3201,7 @@ Partial Class Form87
         '
         'Label140
         '
-        Me.Label140.Location = New System.Drawing.Point(406, 1912)
+        Me.Label140.Location = New System.Drawing.Point(406, 1988)
         Me.Label140.Name = "Label140"
         Me.Label140.Size = New System.Drawing.Size(120, 20)
         Me.Label140.TabIndex = 172
@@ -3209,7 +3209,7 @@ Partial Class Form87
         '
         'Label141
         '
-        Me.Label141.Location = New System.Drawing.Point(532, 1912)
+        Me.Label141.Location = New System.Drawing.Point(532, 1988)
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New System.Drawing.Size(120, 20)
         Me.Label141.TabIndex = 173
@@ -3217,7 +3217,7 @@ Partial Class Form87
         '
         'Label142
         '
-        Me.Label142.Location = New System.Drawing.Point(658, 1912)
+        Me.Label142.Location = New System.Drawing.Point(658, 1988)
         Me.Label142.Name = "Label142"
         Me.Label142.Size = New System.Drawing.Size(120, 20)
         Me.Label142.TabIndex = 174
@@ -3225,7 +3225,7 @@ Partial Class Form87
         '
         'Label144
         '
-        Me.Label144.Location = New System.Drawing.Point(784, 1912)
+        Me.Label144.Location = New System.Drawing.Point(784, 1988)
         Me.Label144.Name = "Label144"
         Me.Label144.Size = New System.Drawing.Size(120, 20)
         Me.Label144.TabIndex = 175
@@ -3233,7 +3233,7 @@ Partial Class Form87
         '
         'Label143
         '
-        Me.Label143.Location = New System.Drawing.Point(8, 1938)
+        Me.Label143.Location = New System.Drawing.Point(8, 2014)
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New System.Drawing.Size(120, 20)
         Me.Label143.TabIndex = 176
@@ -3241,7 +3241,7 @@ Partial Class Form87
         '
         'Label146
         '
-        Me.Label146.Location = New System.Drawing.Point(134, 1938)
+        Me.Label146.Location = New System.Drawing.Point(134, 2014)
         Me.Label146.Name = "Label146"
         Me.Label146.Size = New System.Drawing.Size(120, 20)
         Me.Label146.TabIndex = 177
@@ -3249,7 +3249,7 @@ Partial Class Form87
         '
         'Label145
         '
-        Me.Label145.Location = New System.Drawing.Point(260, 1938)
+        Me.Label145.Location = New System.Drawing.Point(260, 2014)
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New System.Drawing.Size(120, 20)
         Me.Label145.TabIndex = 178
@@ -3267,7 +3267,7 @@ Partial Class Form87
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 620)
         Me.Controls.Add(Me.Panel4)
         Me.Controls.Add(Me.Label22)
         Me.Controls.Add(Me.Label93)
