@@ -1696,7 +1696,7 @@ Partial Class Form89
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(990, 620)
         Me.Controls.Add(Me.ListBox3)
         Me.Controls.Add(Me.TextBox4)
         Me.Controls.Add(Me.Label63)
