@@ -438,7 +438,7 @@ Partial Class Form101
         '
         'Label61
         '
-        Me.Label61.Location = New System.Drawing.Point(386, 8)
+        Me.Label61.Location = New System.Drawing.Point(8, 8)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(120, 20)
         Me.Label61.TabIndex = 18
@@ -736,7 +736,7 @@ Partial Class Form101
         '
         'Label77
         '
-        Me.Label77.Location = New System.Drawing.Point(164, 34)
+        Me.Label77.Location = New System.Drawing.Point(164, 8)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(120, 20)
         Me.Label77.TabIndex = 55
@@ -769,14 +769,14 @@ Partial Class Form101
         'DomainUpDown1
         '
         Me.DomainUpDown1.Items.AddRange(New Object() {"1"})
-        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 34)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(648, 8)
         Me.DomainUpDown1.Name = "DomainUpDown1"
         Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
         Me.DomainUpDown1.TabIndex = 59
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(774, 34)
+        Me.Label207.Location = New System.Drawing.Point(774, 8)
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(120, 20)
         Me.Label207.TabIndex = 60
@@ -784,7 +784,7 @@ Partial Class Form101
         '
         'Label78
         '
-        Me.Label78.Location = New System.Drawing.Point(8, 60)
+        Me.Label78.Location = New System.Drawing.Point(290, 8)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(120, 20)
         Me.Label78.TabIndex = 61
@@ -792,7 +792,7 @@ Partial Class Form101
         '
         'Label79
         '
-        Me.Label79.Location = New System.Drawing.Point(134, 60)
+        Me.Label79.Location = New System.Drawing.Point(416, 8)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(120, 20)
         Me.Label79.TabIndex = 62
@@ -809,7 +809,7 @@ Partial Class Form101
         '
         'Label80
         '
-        Me.Label80.Location = New System.Drawing.Point(260, 60)
+        Me.Label80.Location = New System.Drawing.Point(520, 8)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(120, 20)
         Me.Label80.TabIndex = 64
@@ -866,7 +866,7 @@ Partial Class Form101
         '
         'Label87
         '
-        Me.Label87.Location = New System.Drawing.Point(134, 86)
+        Me.Label87.Location = New System.Drawing.Point(134, 34)
         Me.Label87.Name = "Label87"
         Me.Label87.Size = New System.Drawing.Size(120, 20)
         Me.Label87.TabIndex = 71
@@ -908,14 +908,14 @@ Partial Class Form101
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 86)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(724, 34)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker1.TabIndex = 76
         '
         'Label90
         '
-        Me.Label90.Location = New System.Drawing.Point(8, 112)
+        Me.Label90.Location = New System.Drawing.Point(8, 60)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(120, 20)
         Me.Label90.TabIndex = 77
@@ -923,7 +923,7 @@ Partial Class Form101
         '
         'Label88
         '
-        Me.Label88.Location = New System.Drawing.Point(134, 112)
+        Me.Label88.Location = New System.Drawing.Point(134, 60)
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New System.Drawing.Size(120, 20)
         Me.Label88.TabIndex = 78
@@ -931,7 +931,7 @@ Partial Class Form101
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(260, 112)
+        Me.TextBox8.Location = New System.Drawing.Point(260, 60)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 79
@@ -964,7 +964,7 @@ Partial Class Form101
         '
         'Label218
         '
-        Me.Label218.Location = New System.Drawing.Point(522, 112)
+        Me.Label218.Location = New System.Drawing.Point(522, 60)
         Me.Label218.Name = "Label218"
         Me.Label218.Size = New System.Drawing.Size(120, 20)
         Me.Label218.TabIndex = 82
@@ -972,7 +972,7 @@ Partial Class Form101
         '
         'Label186
         '
-        Me.Label186.Location = New System.Drawing.Point(648, 112)
+        Me.Label186.Location = New System.Drawing.Point(648, 60)
         Me.Label186.Name = "Label186"
         Me.Label186.Size = New System.Drawing.Size(120, 20)
         Me.Label186.TabIndex = 83
@@ -980,7 +980,7 @@ Partial Class Form101
         '
         'Label185
         '
-        Me.Label185.Location = New System.Drawing.Point(774, 112)
+        Me.Label185.Location = New System.Drawing.Point(774, 60)
         Me.Label185.Name = "Label185"
         Me.Label185.Size = New System.Drawing.Size(120, 20)
         Me.Label185.TabIndex = 84
@@ -988,7 +988,7 @@ Partial Class Form101
         '
         'Label191
         '
-        Me.Label191.Location = New System.Drawing.Point(8, 138)
+        Me.Label191.Location = New System.Drawing.Point(8, 86)
         Me.Label191.Name = "Label191"
         Me.Label191.Size = New System.Drawing.Size(120, 20)
         Me.Label191.TabIndex = 85
@@ -996,7 +996,7 @@ Partial Class Form101
         '
         'Label89
         '
-        Me.Label89.Location = New System.Drawing.Point(134, 138)
+        Me.Label89.Location = New System.Drawing.Point(134, 86)
         Me.Label89.Name = "Label89"
         Me.Label89.Size = New System.Drawing.Size(120, 20)
         Me.Label89.TabIndex = 86
@@ -1004,7 +1004,7 @@ Partial Class Form101
         '
         'Label91
         '
-        Me.Label91.Location = New System.Drawing.Point(260, 138)
+        Me.Label91.Location = New System.Drawing.Point(260, 86)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(120, 20)
         Me.Label91.TabIndex = 87
@@ -1012,7 +1012,7 @@ Partial Class Form101
         '
         'Label92
         '
-        Me.Label92.Location = New System.Drawing.Point(386, 138)
+        Me.Label92.Location = New System.Drawing.Point(386, 86)
         Me.Label92.Name = "Label92"
         Me.Label92.Size = New System.Drawing.Size(120, 20)
         Me.Label92.TabIndex = 88
@@ -1020,7 +1020,7 @@ Partial Class Form101
         '
         'Label93
         '
-        Me.Label93.Location = New System.Drawing.Point(512, 138)
+        Me.Label93.Location = New System.Drawing.Point(512, 86)
         Me.Label93.Name = "Label93"
         Me.Label93.Size = New System.Drawing.Size(120, 20)
         Me.Label93.TabIndex = 89
@@ -1028,28 +1028,28 @@ Partial Class Form101
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(638, 138)
+        Me.ComboBox5.Location = New System.Drawing.Point(638, 86)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox5.TabIndex = 90
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(794, 138)
+        Me.ComboBox19.Location = New System.Drawing.Point(794, 86)
         Me.ComboBox19.Name = "ComboBox19"
         Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox19.TabIndex = 91
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(8, 165)
+        Me.TextBox7.Location = New System.Drawing.Point(8, 113)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(150, 20)
         Me.TextBox7.TabIndex = 92
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(164, 165)
+        Me.Label17.Location = New System.Drawing.Point(164, 113)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 93
@@ -1057,7 +1057,7 @@ Partial Class Form101
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(290, 165)
+        Me.Label18.Location = New System.Drawing.Point(290, 113)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 94
@@ -1065,7 +1065,7 @@ Partial Class Form101
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(416, 165)
+        Me.Label19.Location = New System.Drawing.Point(416, 113)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 95
@@ -1073,28 +1073,28 @@ Partial Class Form101
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(542, 165)
+        Me.TextBox3.Location = New System.Drawing.Point(542, 113)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(150, 20)
         Me.TextBox3.TabIndex = 96
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(698, 165)
+        Me.TextBox2.Location = New System.Drawing.Point(698, 113)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 97
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(8, 191)
+        Me.TextBox1.Location = New System.Drawing.Point(8, 139)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(150, 20)
         Me.TextBox1.TabIndex = 98
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(164, 191)
+        Me.Label15.Location = New System.Drawing.Point(164, 139)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 99
@@ -1102,7 +1102,7 @@ Partial Class Form101
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(290, 191)
+        Me.Label14.Location = New System.Drawing.Point(290, 139)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 100
@@ -1110,7 +1110,7 @@ Partial Class Form101
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(416, 191)
+        Me.Label13.Location = New System.Drawing.Point(416, 139)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 20)
         Me.Label13.TabIndex = 101
@@ -1118,7 +1118,7 @@ Partial Class Form101
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(542, 191)
+        Me.Label12.Location = New System.Drawing.Point(542, 139)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 102
@@ -1126,7 +1126,7 @@ Partial Class Form101
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(668, 191)
+        Me.Label11.Location = New System.Drawing.Point(668, 139)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 103
@@ -1134,7 +1134,7 @@ Partial Class Form101
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(794, 191)
+        Me.Label10.Location = New System.Drawing.Point(794, 139)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 104
@@ -1142,7 +1142,7 @@ Partial Class Form101
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 217)
+        Me.Label9.Location = New System.Drawing.Point(8, 165)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 105
@@ -1150,7 +1150,7 @@ Partial Class Form101
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(134, 217)
+        Me.Label8.Location = New System.Drawing.Point(134, 165)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 106
@@ -1158,7 +1158,7 @@ Partial Class Form101
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 217)
+        Me.Label7.Location = New System.Drawing.Point(260, 165)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 107
@@ -1166,7 +1166,7 @@ Partial Class Form101
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(386, 217)
+        Me.Label6.Location = New System.Drawing.Point(386, 165)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(120, 20)
         Me.Label6.TabIndex = 108
@@ -1174,7 +1174,7 @@ Partial Class Form101
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(512, 217)
+        Me.Label5.Location = New System.Drawing.Point(512, 165)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 109
@@ -1182,7 +1182,7 @@ Partial Class Form101
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(638, 217)
+        Me.Label4.Location = New System.Drawing.Point(638, 165)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 20)
         Me.Label4.TabIndex = 110
@@ -1190,7 +1190,7 @@ Partial Class Form101
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(764, 217)
+        Me.Label3.Location = New System.Drawing.Point(764, 165)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 111
@@ -1198,14 +1198,14 @@ Partial Class Form101
         '
         'DataGrid1
         '
-        Me.DataGrid1.Location = New System.Drawing.Point(8, 243)
+        Me.DataGrid1.Location = New System.Drawing.Point(8, 191)
         Me.DataGrid1.Name = "DataGrid1"
         Me.DataGrid1.Size = New System.Drawing.Size(760, 200)
         Me.DataGrid1.TabIndex = 112
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(774, 243)
+        Me.Label20.Location = New System.Drawing.Point(774, 191)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 20)
         Me.Label20.TabIndex = 113
@@ -1213,7 +1213,7 @@ Partial Class Form101
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(8, 449)
+        Me.Label21.Location = New System.Drawing.Point(8, 397)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 114
@@ -1221,7 +1221,7 @@ Partial Class Form101
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(134, 449)
+        Me.Label23.Location = New System.Drawing.Point(134, 397)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.TabIndex = 115
@@ -1229,7 +1229,7 @@ Partial Class Form101
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(260, 449)
+        Me.Label24.Location = New System.Drawing.Point(260, 397)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(120, 20)
         Me.Label24.TabIndex = 116
@@ -1237,7 +1237,7 @@ Partial Class Form101
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(386, 449)
+        Me.Label25.Location = New System.Drawing.Point(386, 397)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(120, 20)
         Me.Label25.TabIndex = 117
@@ -1245,7 +1245,7 @@ Partial Class Form101
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(512, 449)
+        Me.Label26.Location = New System.Drawing.Point(512, 397)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(120, 20)
         Me.Label26.TabIndex = 118
@@ -1253,7 +1253,7 @@ Partial Class Form101
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(638, 449)
+        Me.Label27.Location = New System.Drawing.Point(638, 397)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 119
@@ -1261,7 +1261,7 @@ Partial Class Form101
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(542, 185)
+        Me.ListBox2.Location = New System.Drawing.Point(542, 133)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 120
@@ -1336,7 +1336,7 @@ Partial Class Form101
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(134, 475)
+        Me.ComboBox1.Location = New System.Drawing.Point(300, 449)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 126
@@ -1398,7 +1398,7 @@ Partial Class Form101
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(260, 502)
+        Me.Label44.Location = New System.Drawing.Point(260, 423)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
@@ -1500,7 +1500,7 @@ Partial Class Form101
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(638, 502)
+        Me.Label48.Location = New System.Drawing.Point(638, 423)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 138
@@ -1508,7 +1508,7 @@ Partial Class Form101
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(764, 502)
+        Me.Label16.Location = New System.Drawing.Point(764, 423)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 139
@@ -1524,7 +1524,7 @@ Partial Class Form101
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(134, 528)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(134, 449)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 141
@@ -1588,7 +1588,7 @@ Partial Class Form101
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(466, 554)
+        Me.Label33.Location = New System.Drawing.Point(466, 449)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 149
@@ -1636,7 +1636,7 @@ Partial Class Form101
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 582)
+        Me.ClientSize = New System.Drawing.Size(990, 478)
         Me.Controls.Add(Me.GroupBox6)
         Me.Controls.Add(Me.GroupBox7)
         Me.Controls.Add(Me.GroupBox8)

@@ -1218,7 +1218,7 @@ Partial Class Form9
         '
         'ListBox2
         '
-        Me.ListBox2.Location = New System.Drawing.Point(260, -9)
+        Me.ListBox2.Location = New System.Drawing.Point(260, 133)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(250, 120)
         Me.ListBox2.TabIndex = 119
@@ -1284,7 +1284,7 @@ Partial Class Form9
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(340, 423)
+        Me.ComboBox1.Location = New System.Drawing.Point(774, 397)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 125
@@ -1353,7 +1353,7 @@ Partial Class Form9
         '
         'Label44
         '
-        Me.Label44.Location = New System.Drawing.Point(698, 450)
+        Me.Label44.Location = New System.Drawing.Point(8, 424)
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(120, 20)
         Me.Label44.TabIndex = 134
@@ -1460,7 +1460,7 @@ Partial Class Form9
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(134, 476)
+        Me.Label48.Location = New System.Drawing.Point(134, 424)
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(120, 20)
         Me.Label48.TabIndex = 138
@@ -1468,7 +1468,7 @@ Partial Class Form9
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(260, 476)
+        Me.Label16.Location = New System.Drawing.Point(260, 424)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 139
@@ -1484,7 +1484,7 @@ Partial Class Form9
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(512, 476)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(512, 424)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
         Me.DateTimePicker2.TabIndex = 141
@@ -1499,7 +1499,7 @@ Partial Class Form9
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(794, 476)
+        Me.Label22.Location = New System.Drawing.Point(794, 424)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 143
@@ -1596,7 +1596,7 @@ Partial Class Form9
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 504)
+        Me.ClientSize = New System.Drawing.Size(990, 452)
         Me.Controls.Add(Me.GroupBox9)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.GroupBox12)
