@@ -733,7 +733,7 @@ Partial Class Form113
         Me.RadioButton8.Name = "RadioButton8"
         Me.RadioButton8.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton8.TabIndex = 46
-        Me.RadioButton8.Text = "حساب عميل أو مورد"
+        Me.RadioButton8.Text = "حساب صندوق"
         '
         'RadioButton7
         '
@@ -741,7 +741,7 @@ Partial Class Form113
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton7.TabIndex = 47
-        Me.RadioButton7.Text = "حساب رئيسي"
+        Me.RadioButton7.Text = "حساب عميل أو مورد"
         '
         'DataGridView1
         '

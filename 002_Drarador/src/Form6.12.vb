@@ -37,9 +37,10 @@ Partial Public Class Form6
     End Sub
 
     ''' <summary>
-    ''' Posts the voucher in the grid. When kin is 1 it writes a new voucher under new_number + 1.
-    ''' When kin is 2 it deletes the voucher stored under old_number and writes it again under the
-    ''' same number. Both Button1 and this label run this same path.
+    ''' Posts the voucher in the grid. When kin is 1 it writes a new voucher under new_number, which
+    ''' get_number gives as the highest number plus one, the number Label26_Click shows and Label53
+    ''' saves under. When kin is 2 it deletes the voucher stored under old_number and writes it again
+    ''' under the same number. Both Button1 and this label run this same path.
     ''' </summary>
     Private Sub Label63_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label63.Click
         ' im stays Nothing. The hover handlers never read sender or e, so they accept it.
@@ -96,15 +97,15 @@ Partial Public Class Form6
                 ' bond3 gets the number through Modify_num, while the ledger and daily records get
                 ' it as written. delet_record for bond3 also uses Modify_num(old_number), so both
                 ' sides must keep that form.
-                insert_record1("bond3", DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, Modify_num(new_number + 1), "دفع", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, cardenal, orderz, ComboBox19.Text.Trim, 0, 0, bas42, "1", DataGrid1.Item(i, 0), "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "")
+                insert_record1("bond3", DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, Modify_num(new_number), "دفع", TextBox2.Text, TextBox3.Text, Label18.Text, Label17.Text, Label78.Text, DomainUpDown1.Text, cardenal, orderz, ComboBox19.Text.Trim, 0, 0, bas42, "1", DataGrid1.Item(i, 0), "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "")
 
-                insert_record(asass, DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, (new_number + 1), "دفع", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
+                insert_record(asass, DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), DataGrid1.Item(i, 2).ToString, date1, new_number, "دفع", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
 
 
                     ' The daily journal is keyed by the text "دفع " followed by the voucher
                     ' number. delet_record1 finds old entries by exactly this text, so its format
                     ' must not change.
-                    insert_record5("daily", DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), TextBox2.Text, date1, "دفع " & (new_number + 1), " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
+                    insert_record5("daily", DataGrid1.Item(i, 0), d, DataGrid1.Item(i, 1), TextBox2.Text, date1, "دفع " & new_number, " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
                 End If
 
             Next
@@ -117,10 +118,10 @@ Partial Public Class Form6
             name2 = Modify_table(name2)
 
 
-            insert_record(name2, 0, c, TextBox3.Text, TextBox2.Text, date1, (new_number + 1), "دفع", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
-            ' In Visual Basic, + binds tighter than &, so this gives the same key text as the row
-            ' entries, for example "دفع 15" when new_number is 14.
-            insert_record5("daily", 0, c.ToString, TextBox3.Text, TextBox2.Text, date1, "دفع " & new_number + 1, " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
+            insert_record(name2, 0, c, TextBox3.Text, TextBox2.Text, date1, new_number, "دفع", TextBox2.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
+            ' This gives the same key text as the row entries, for example "دفع 15" when new_number
+            ' is 15.
+            insert_record5("daily", 0, c.ToString, TextBox3.Text, TextBox2.Text, date1, "دفع " & new_number, " ", Label78.Text, DomainUpDown1.Text, cardenal, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
 
             h = h + 1
             updat = 0
@@ -128,7 +129,7 @@ Partial Public Class Form6
             Label26_Click(sender, e)
             ' Exit Sub keeps the rewrite block below from running after a new voucher has been
             ' posted.
-            TextBox1.Text = new_number + 1
+            TextBox1.Text = new_number
             Exit Sub
         End If
 

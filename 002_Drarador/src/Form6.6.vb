@@ -144,10 +144,12 @@ Partial Public Class Form6
 
             ' x1 is -1 when no row matched the number. The form then shows Label19, sets lin to -1
             ' and returns before the lists and totals are reset, so they still hold what was shown
-            ' before.
+            ' before. The grid gets an empty copy of data_table, so the new row it adds for the lines
+            ' does not move the boxes bound to data_table onto that row and blank them.
             If x1 < 0 Then
 
                 updat = 0
+                DataGrid1.DataSource = data_table.Clone()
 
 
                 Label17.Enabled = False

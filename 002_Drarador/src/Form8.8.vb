@@ -21,6 +21,8 @@ Partial Public Class Form8
             ' statement, the three columns of the grid that the save reads.
             Dim row2 As Integer = DataGrid1.CurrentCell.ColumnNumber
             Dim rowNumber As Integer = DataGrid1.CurrentCell.RowNumber
+            ' An emptied grid (a new receipt saved with no lines) has no row to read.
+            If BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count = 0 Then Exit Sub
             updat = 1
             ' Entering the account column with an empty amount puts 0 in the amount cell first.
             If row2 = 1 And DataGrid1(rowNumber, 0).ToString = "" Then

@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 
 ' Issue 35: accounts and vouchers faults (receipt lines, instalment receipt's new row, opening entry's date,
-' the service transaction's client debit, instalment card on a full account name).
+' the service transaction's client debit, instalment card on a full account name). Issue 44: the chart of accounts'
+' account kinds, the payment voucher's number, the receipt saved with no lines.
 <Collection("program")>
 Public Class VoucherFaultsTests
     Private ReadOnly program As ProgramFixture
@@ -125,6 +126,127 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Directories > chart of accounts (Form113): the account kind captioned "حساب عميل أو مورد" saves an account
+    ' that the purchase invoice (Form115) lists among its suppliers (Label1) and not among its cash boxes.
+    <Fact>
+    Public Sub TheCustomerOrSupplierKindIsListedAsAParty()
+        Dim f = Company()
+        Dim a = Kind(f, "3508", "حساب عميل أو مورد")
+        WithScreens(Sub(boxes)
+                        Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                        Click(p.Label1)
+                        Assert.True(p.ListBox2.Items.Contains(a) AndAlso Not p.ComboBox4.Items.Contains(a), String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Directories > chart of accounts (Form113): the account kind captioned "حساب صندوق" saves an account that the
+    ' purchase invoice (Form115) lists among its cash boxes (ComboBox4) and not among its suppliers.
+    <Fact>
+    Public Sub TheCashBoxKindIsListedAsABox()
+        Dim f = Company()
+        Dim a = Kind(f, "3509", "حساب صندوق")
+        WithScreens(Sub(boxes)
+                        Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                        Click(p.Label1)
+                        Assert.True(p.ComboBox4.Items.Contains(a) AndAlso Not p.ListBox2.Items.Contains(a), String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Vouchers > payment voucher (Form6): a new voucher, its line typed after leaving the number box, is saved
+    ' under the number that box showed when the screen opened.
+    <Fact>
+    Public Sub APaymentVoucherIsSavedUnderTheNumberItShows()
+        Dim f = Company()
+        Assert.Equal("", Payment(f, Account("3507"), "B44 payment"))
+    End Sub
+
+    ' Vouchers > payment voucher (Form6): a voucher over its account's allowance, added from the allowance box
+    ' (GroupBox10), is saved under the number the number box showed.
+    <Fact>
+    Public Sub APaymentOverTheAllowanceIsSavedUnderTheNumberItShows()
+        Dim f = Company()
+        If Rows("select * from treetable where anumber = '3510'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            t.ToolStripButton1.PerformClick()
+                            t.TextBox1.Text = "3510" : t.TextBox2.Text = "B44 3510" : t.ComboBox1.Text = "ميزانية"
+                            t.TextBox5.Text = "10" : t.RadioButton1.Checked = True
+                            t.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Assert.Equal("", Payment(f, Account("3510"), "B44 over"))
+    End Sub
+
+    ' Vouchers > receipt voucher (Form8): a new receipt ("جديد" pressed after a click into the lines) saved with no
+    ' lines shows no message.
+    <Fact>
+    Public Sub AnEmptyReceiptSavesWithNoMessage()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form8", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0303")), Form8)
+                        Click(v.Label26)
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Click(v.Label26)
+                        Dim shown = boxes.Texts.Count
+                        Click(v.Label21)
+                        Click(v.Label51)
+                        Assert.True(boxes.Texts.Count = shown, String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' A payment voucher (Form6) opened from its menu: the user leaves the number box for the grid, types a line of
+    ' 45 on the account a with the statement, and adds it (through the allowance box when that shows). What went
+    ' wrong, or "" when the line was saved under the number the box showed.
+    Private Function Payment(f As Form1, a As String, statement As String) As String
+        Dim said As String = ""
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form6", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0304")), Form6)
+                        Dim shown = v.TextBox1.Text
+                        Raise(v.TextBox1, "OnLeave")
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "45")
+                        Edit(v.DataGrid1, 0, 1, a)
+                        Edit(v.DataGrid1, 0, 2, statement)
+                        v.DataGrid1.CurrentCell = New DataGridCell(0, 0)
+                        Application.DoEvents()
+                        Click(v.Label21)
+                        v.Button8.PerformClick()
+                        If v.GroupBox10.Visible Then v.Button1.PerformClick()
+                        Dim saved = Rows("select * from bond3 where declaration = '" & statement & "'")
+                        If saved.Count <> 1 OrElse CStr(saved(0)("bnumber")) <> Modify_num(shown) Then
+                            said = "shown " & shown & ", saved " & String.Join(",", saved.Select(Function(r) CStr(r("bnumber")))) & ": " & String.Join(" | ", boxes.Texts)
+                        End If
+                    End Sub)
+        Return said
+    End Function
+
+    ' The account n added in the accounts tree (Form113) with the account kind captioned so, and a store for the
+    ' invoices (Form62) when there is none; the account's full name.
+    Private Function Kind(f As Form1, n As String, caption As String) As String
+        If Rows("select * from treetable where anumber = '" & n & "'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            t.ToolStripButton1.PerformClick()
+                            t.TextBox1.Text = n : t.TextBox2.Text = "B44 " & n : t.ComboBox1.Text = "ميزانية"
+                            Dim kinds = {t.RadioButton6, t.RadioButton7, t.RadioButton8}
+                            Assert.True(kinds.Any(Function(r) r.Text = caption), String.Join(" | ", kinds.Select(Function(r) r.Text)))
+                            kinds.Single(Function(r) r.Text = caption).Checked = True
+                            t.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        If Rows("select * from stores1").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim card = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                            card.ToolStripButton6.PerformClick()
+                            card.TextBox5.Text = "المستودع الرئيسي"
+                            card.ToolStripButton7.PerformClick()
+                        End Sub)
+        End If
+        Return Account(n)
+    End Function
+
     ' A Form218 transaction for the client a: fees 100, insurance 50, inspection 25, a line of 40, payment 30.
     Private Sub Transaction(f As Form1, a As String)
         Dim b = Account("3505")
@@ -140,11 +262,11 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
-    ' The accounts 3501..3506 (3506 a cash box) added in the accounts tree (Form113), and a box chosen in the
-    ' voucher options (Form109) when none is.
+    ' The accounts 3501..3507 (3506 a cash box) added in the accounts tree (Form113), and the receipt and payment
+    ' boxes chosen in the voucher options (Form109) when none is.
     Private Function Company() As Form1
         Dim f = program.MainForm()
-        For Each n In {"3501", "3502", "3503", "3504", "3505", "3506"}
+        For Each n In {"3501", "3502", "3503", "3504", "3505", "3506", "3507"}
             If Rows("select * from treetable where anumber = '" & n & "'").Count = 0 Then
                 WithScreens(Sub(boxes)
                                 Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
@@ -155,10 +277,11 @@ Public Class VoucherFaultsTests
                             End Sub)
             End If
         Next
-        If get_box = "" Then
+        If get_box = "" Or pay_box = "" Then
             WithScreens(Sub(boxes)
                             Dim o = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
                             o.ComboBox5.SelectedItem = "B35 3506  -3506"
+                            o.ComboBox1.SelectedItem = "B35 3506  -3506"
                             o.ToolStripButton2.PerformClick()
                         End Sub)
         End If
@@ -177,6 +300,13 @@ Public Class VoucherFaultsTests
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             Invoke(box, {New KeyPressEventArgs(text(0))})
         box.Text = text
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises the control's event (OnLeave ...), as a user's move does.</summary>
+    Private Shared Sub Raise(c As Control, name As String)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(c, {EventArgs.Empty})
         Application.DoEvents()
     End Sub
 
