@@ -261,7 +261,7 @@ Partial Class Form117
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(8, 58)
+        Me.Label10.Location = New System.Drawing.Point(164, 58)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 2
@@ -269,7 +269,7 @@ Partial Class Form117
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(134, 58)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 58)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox1.TabIndex = 3
@@ -306,11 +306,11 @@ Partial Class Form117
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(854, 58)
+        Me.Label3.Location = New System.Drawing.Point(164, 504)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 8
-        Me.Label3.Text = ""
+        Me.Label3.Text = "اسم حساب العميل"
         '
         'TextBox1
         '
@@ -329,11 +329,11 @@ Partial Class Form117
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(290, 85)
+        Me.Label5.Location = New System.Drawing.Point(602, 423)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(120, 20)
         Me.Label5.TabIndex = 11
-        Me.Label5.Text = ""
+        Me.Label5.Text = "حساب الفحص"
         '
         'TextBox2
         '
@@ -456,11 +456,11 @@ Partial Class Form117
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(8, 164)
+        Me.Label14.Location = New System.Drawing.Point(728, 504)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 28
-        Me.Label14.Text = ""
+        Me.Label14.Text = "حساب الدفعة"
         '
         'ComboBox8
         '
@@ -475,26 +475,26 @@ Partial Class Form117
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 30
-        Me.Label15.Text = ""
+        Me.Label15.Text = "نوع المعاملة"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(416, 164)
+        Me.Label16.Location = New System.Drawing.Point(854, 164)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 31
-        Me.Label16.Text = ""
+        Me.Label16.Text = "التأمين"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(542, 164)
+        Me.TextBox8.Location = New System.Drawing.Point(416, 164)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 32
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(698, 164)
+        Me.Label17.Location = New System.Drawing.Point(572, 164)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 33
@@ -502,18 +502,18 @@ Partial Class Form117
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(824, 164)
+        Me.TextBox9.Location = New System.Drawing.Point(698, 164)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(150, 20)
         Me.TextBox9.TabIndex = 34
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(8, 191)
+        Me.Label18.Location = New System.Drawing.Point(728, 191)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 35
-        Me.Label18.Text = ""
+        Me.Label18.Text = "الفحص"
         '
         'TextBox10
         '
@@ -569,11 +569,11 @@ Partial Class Form117
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(774, 217)
+        Me.Label21.Location = New System.Drawing.Point(446, 504)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 40
-        Me.Label21.Text = ""
+        Me.Label21.Text = "الدفعة"
         '
         'DateTimePicker1
         '
@@ -608,14 +608,14 @@ Partial Class Form117
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(602, 423)
+        Me.TextBox12.Location = New System.Drawing.Point(572, 191)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(150, 20)
         Me.TextBox12.TabIndex = 45
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(758, 423)
+        Me.TextBox13.Location = New System.Drawing.Point(8, 504)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(150, 20)
         Me.TextBox13.TabIndex = 46
@@ -630,7 +630,7 @@ Partial Class Form117
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(134, 450)
+        Me.TextBox15.Location = New System.Drawing.Point(290, 504)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(150, 20)
         Me.TextBox15.TabIndex = 48
@@ -645,7 +645,7 @@ Partial Class Form117
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(416, 450)
+        Me.ComboBox4.Location = New System.Drawing.Point(572, 504)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
         Me.ComboBox4.TabIndex = 50
@@ -719,7 +719,7 @@ Partial Class Form117
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 514)
+        Me.ClientSize = New System.Drawing.Size(990, 541)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.ComboBox3)

@@ -243,7 +243,7 @@ Partial Class Form256
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 20)
         Me.Label1.TabIndex = 3
-        Me.Label1.Text = ""
+        Me.Label1.Text = "اسم المستفيد"
         '
         'ToolStrip2
         '
