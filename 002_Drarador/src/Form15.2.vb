@@ -275,6 +275,7 @@ Partial Public Class Form15
 
         Try
 
+            qq = 0
             ' RadioButton4 uses a prefix match on ddd. Both kinds set by RadioButton5 and
             ' RadioButton6 begin with that same text.
             If RadioButton4.Checked = True Then

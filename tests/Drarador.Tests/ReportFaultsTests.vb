@@ -60,6 +60,24 @@ Public Class ReportFaultsTests
                     End Sub)
     End Sub
 
+    ' Stock reports > sales analysis of one item, run twice in the same window: the second run gives the same quantity
+    ' (salse_rep9 added its quantity to the one the first run left).
+    <Fact>
+    Public Sub ASecondSalesAnalysisRunDoesNotCarryTheFirstQuantity()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form15", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0610"))
+                        Ctl(Of RadioButton)(r, "RadioButton1").Checked = True
+                        Ctl(Of RadioButton)(r, "RadioButton4").Checked = True
+                        Ctl(Of TextBox)(r, "TextBox2").Text = "Ink37  -R37"
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Dim first = Ctl(Of Label)(r, "Label24").Text
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Assert.True(Val(first) > 0)
+                        Assert.Equal(first, Ctl(Of Label)(r, "Label24").Text)
+                    End Sub)
+    End Sub
+
     ''' <summary>
     ''' Once: the report headers (the report wizard), the accounts, the invoice options' accounts (saved), the item card,
     ''' a cash sales invoice of 3 and a journal voucher of 40 from the cash account to rent, as a user makes them.
