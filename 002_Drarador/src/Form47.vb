@@ -302,7 +302,6 @@ Public Class Form47
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
         ' "موافق" command
-        Label19.Enabled = False
         Cursor = Cursors.WaitCursor
         If ummprofp = 0 Then
             Label19.Enabled = False
