@@ -21,6 +21,9 @@ Public Class Form33
     Private acoex As Integer
     Private rb As Integer = 0
     Private camount1 As Decimal
+    ' The discount and freight accounts of the invoice new_bills read last (its bill rows' m_discount and m_tran).
+    Private dis_acc As String
+    Private tran_acc As String
     Private strtdate As String
     Private enddate As String
     Private mnuColoring As New MenuColoring
@@ -389,6 +392,7 @@ Public Class Form33
 
                 Dim bk As String = data_row("bkind").ToString
                 Dim bn As String = data_row("bnumber").ToString
+                dis_acc = "" : tran_acc = ""
                 ' rb numbers the statement lines in insert order. It is reset to 0 before each
                 ' run, and every detail, discount and freight line advances it.
                 rb += 1
@@ -397,43 +401,43 @@ Public Class Form33
 
                 If data_row("bkind").ToString = "شراء آجل" Then
                     Call new_bills("bill", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالمكتسب1003", bn, "شراء", "حسم شراء")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "شراء", "نقل شراء")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "شراء", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "شراء", bk)
 
                 ElseIf data_row("bkind").ToString = "شراء نقدي" And data_row("debt").ToString = "0" Then
                     Call new_bills("bill", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالمكتسب1003", bn, "شراء", "حسم شراء")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "شراء", "نقل شراء")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "شراء", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "شراء", bk)
 
                 ElseIf data_row("bkind").ToString = "مبيع آجل" Then
                     Call new_bills("bill2", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالممنوح903", bn, "مبيع", "حسم مبيع")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "مبيع", "نقل مبيع")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "مبيع", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "مبيع", bk)
 
                 ElseIf data_row("bkind").ToString = "مبيع نقدي" And data_row("credit").ToString = "0" Then
                     Call new_bills("bill2", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالممنوح903", bn, "مبيع", "حسم مبيع")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "مبيع", "نقل مبيع")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "مبيع", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "مبيع", bk)
 
                 ElseIf data_row("bkind").ToString = "مرتجع شراء آجل" Then
                     Call new_bills("bill4", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالمكتسب1003", bn, "مرتجع شراء", "حسم شراء")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "مرتجع شراء", "نقل مرتجع شراء")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "مرتجع شراء", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "مرتجع شراء", bk)
 
                 ElseIf data_row("bkind").ToString = "مرتجع شراء نقدي" And data_row("credit").ToString = "0" Then
                     Call new_bills("bill4", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالمكتسب1003", bn, "مرتجع شراء", "حسم شراء")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "مرتجع شراء", "نقل مرتجع شراء")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "مرتجع شراء", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "مرتجع شراء", bk)
 
                 ElseIf data_row("bkind").ToString = "مرتجع مبيع آجل" Then
                     Call new_bills("bill3", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالممنوح903", bn, "مرتجع مبيع", "حسم مبيع")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "مرتجع مبيع", "نقل مرتجع مبيع")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "مرتجع مبيع", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "مرتجع مبيع", bk)
 
                 ElseIf data_row("bkind").ToString = "مرتجع مبيع نقدي" And data_row("debt").ToString = "0" Then
                     Call new_bills("bill3", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
-                    Call new_bills("الحسمالممنوح903", bn, "مرتجع مبيع", "حسم مبيع")
-                    Call new_bills("مصاريفنقلالفواتير904", bn, "مرتجع مبيع", "نقل مرتجع مبيع")
+                    If dis_acc <> "" Then Call new_bills(dis_acc, bn, "مرتجع مبيع", bk)
+                    If tran_acc <> "" Then Call new_bills(tran_acc, bn, "مرتجع مبيع", bk)
 
                 ElseIf data_row("bkind").ToString = "إد.تصنيع آجل" Then
                     Call new_bills("billx2", data_row("bnumber").ToString, data_row("bkind").ToString, data_row("bkind").ToString)
@@ -497,11 +501,12 @@ Public Class Form33
             Dim strSQL As String
             Dim num1 As String
 
-            If bills = "الحسمالمكتسب1003" Or bills = "الحسمالممنوح903" Then
+            If bills = dis_acc Or bills = tran_acc Then
                 ' SQL AND binds tighter than OR, so this matches (bnumber=@num1 and bkind=@kind)
-                ' or (bnumber=@num2 and bkind=@kind1). The bills name is concatenated without
-                ' quoting, and callers here pass only fixed table names.
-                strSQL = "select * from " & bills & " WHERE bnumber = @num1 and bkind = @kind or bnumber = @num2 and bkind = @kind1"
+                ' or (bnumber=@num2 and bkind=@kind1). The discount and freight lines are read from
+                ' the ledger of the account the invoice posted them to (bills), under the invoice's
+                ' own number and kind (@kind1).
+                strSQL = "select * from " & Modify_table(Modify_table(Modify_table(bills))) & " WHERE bnumber = @num1 and bkind = @kind or bnumber = @num2 and bkind = @kind1"
                 num1 = new_number
             Else
                 strSQL = "select * from " & bills & " WHERE bnumber = @num1 and bkind = @kind or bnumber = @num2 and bkind = @kind1"
@@ -525,7 +530,7 @@ Public Class Form33
             End If
             Dim i As Integer
 
-            If (bills = "الحسمالمكتسب1003" And new_kind = "شراء") Or (bills = "الحسمالمكتسب1003" And new_kind1 = "حسم شراء") Then
+            If bills = dis_acc And new_kind = "شراء" Then
 
                 For i = 0 To num_row
 
@@ -533,9 +538,9 @@ Public Class Form33
 
                     rb += 1
 
-                    insert_record("acoshow", " ", " ", " ", "الحسم المكتسب  -1003", " ", " ", data_row("credit").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
+                    insert_record("acoshow", " ", " ", " ", bills, " ", " ", data_row("credit").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
                 Next
-            ElseIf (bills = "الحسمالممنوح903" And new_kind = "مبيع") Or (bills = "الحسمالممنوح903" And new_kind1 = "حسم مبيع") Then
+            ElseIf bills = dis_acc And new_kind = "مبيع" Then
 
                 For i = 0 To num_row
 
@@ -543,40 +548,41 @@ Public Class Form33
 
                     rb += 1
 
-                    insert_record("acoshow", " ", " ", " ", "الحسم الممنوح  -903", " ", " ", data_row("debt").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
+                    insert_record("acoshow", " ", " ", " ", bills, " ", " ", data_row("debt").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
                 Next
-            ElseIf (bills = "الحسمالمكتسب1003" And new_kind = "مرتجع شراء") Or (bills = "الحسمالمكتسب1003" And new_kind1 = "حسم شراء") Then
+            ElseIf bills = dis_acc And new_kind = "مرتجع شراء" Then
 
                 For i = 0 To num_row
 
                     data_row = data_set.Tables(0).Rows(i)
 
                     rb += 1
-                    insert_record("acoshow", " ", " ", " ", "الحسم المكتسب  -1003", "", "", data_row("debt").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
+                    insert_record("acoshow", " ", " ", " ", bills, "", "", data_row("debt").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
                 Next
-            ElseIf (bills = "الحسمالممنوح903" And new_kind = "مرتجع مبيع") Or (bills = "الحسمالممنوح903" And new_kind1 = "حسم مبيع") Then
+            ElseIf bills = dis_acc And new_kind = "مرتجع مبيع" Then
 
                 For i = 0 To num_row
 
                     data_row = data_set.Tables(0).Rows(i)
 
                     rb += 1
-                    insert_record("acoshow", " ", " ", " ", "الحسم الممنوح  -903", "", "", data_row("credit").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
+                    insert_record("acoshow", " ", " ", " ", bills, "", "", data_row("credit").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
                 Next
-            ElseIf (bills = "مصاريفنقلالفواتير904" And new_kind = "شراء") Or (bills = "مصاريفنقلالفواتير904" And new_kind1 = "نقل شراء") Then
+            ElseIf bills = tran_acc Then
 
                 For i = 0 To num_row
 
                     data_row = data_set.Tables(0).Rows(i)
 
                     rb += 1
-                    insert_record("acoshow", " ", " ", " ", "مصاريف نقل الفواتير  -904", "", "", data_row("debt").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
+                    insert_record("acoshow", " ", " ", " ", bills, "", "", data_row("debt").ToString, data_row("bkind").ToString & " " & data_row("bnumber").ToString, " ", rb, " ", 0)
                 Next
             Else
 
                 For i = 0 To num_row
 
                     data_row = data_set.Tables(0).Rows(i)
+                    dis_acc = data_row("m_discount").ToString : tran_acc = data_row("m_tran").ToString
                     Dim yammanh As Decimal
                     ' A diskind of 0 means the discount is an amount. Any other value means it is
                     ' a percent of bill2: discount 5 on a bill2 of 2000 gives 100. bill2 is read

@@ -78,6 +78,37 @@ Public Class ReportFaultsTests
                     End Sub)
     End Sub
 
+    ' Account reports > account statement of the cash account: a cash sale with a discount and freight lists both lines
+    ' from the accounts the invoice posted them to (it read fixed ledgers no company has: A1465 'Invalid object name').
+    <Fact>
+    Public Sub TheAccountStatementListsTheInvoiceDiscountAndFreight()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim invoice = Opened("Form263", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0402"))
+                        Ctl(Of ComboBox)(invoice, "ComboBox1").SelectedItem = "نقدي"
+                        Dim grid = Ctl(Of DataGridView)(invoice, "DataGridView1")
+                        Edit(grid, 0, "Column1", "R37")
+                        Edit(grid, 0, "Column3", "1")
+                        For Each a In {"TextBox6|2", "TextBox8|1"}
+                            Dim p = a.Split("|"c)
+                            Dim box = Ctl(Of TextBox)(invoice, p(0))
+                            box.Text = p(1)
+                            Raise(box, "OnLeave", EventArgs.Empty)
+                        Next
+                        Tool(invoice, "ToolStripButton2").PerformClick()
+                        invoice.Close()
+                        Dim r = Opened("Form33", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0703"))
+                        Dim account = Ctl(Of TextBox)(r, "TextBox1")
+                        account.Text = "الصندوق37  -3731"
+                        Raise(account, "OnLeave", EventArgs.Empty)
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Dim shown = CType(Ctl(Of DataGrid)(r, "DataGrid1").DataSource, DataTable).Rows.Cast(Of DataRow)()
+                        Assert.Contains(shown, Function(x) CStr(x("declaration")) = "الحسم الممنوح37  -3703" AndAlso Val(x("msum")) = 2)
+                        Assert.Contains(shown, Function(x) CStr(x("declaration")) = "نقل المبيعات37  -3706" AndAlso Val(x("msum")) = 1)
+                        Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("Invalid object name"))
+                    End Sub)
+    End Sub
+
     ''' <summary>
     ''' Once: the report headers (the report wizard), the accounts, the invoice options' accounts (saved), the item card,
     ''' a cash sales invoice of 3 and a journal voucher of 40 from the cash account to rent, as a user makes them.
