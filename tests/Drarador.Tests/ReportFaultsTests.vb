@@ -109,6 +109,23 @@ Public Class ReportFaultsTests
                     End Sub)
     End Sub
 
+    ' Account reports > dues statement of the sales account, Print: the preview opens with the grid's lines (the print
+    ' read columns the grid does not have: A5450 'Column name Column16 cannot be found').
+    <Fact>
+    Public Sub TheDuesStatementPrintStagesTheGridLines()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form187", Sub() ProgramFixture.ClickMenu(f, "ButtonItem63"))
+                        Ctl(Of TextBox)(r, "TextBox1").Text = "مبيعات37  -3701"
+                        Ctl(Of RadioButton)(r, "RadioButton3").Checked = True
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Using New PrintDialogs
+                            Opened("Form76", Sub() Tool(r, "ToolStripButton2").PerformClick())
+                        End Using
+                        Assert.Contains(Rows("select * from caltevik"), Function(x) x.ItemArray.Contains("مبيع نقدي"))
+                    End Sub)
+    End Sub
+
     ''' <summary>
     ''' Once: the report headers (the report wizard), the accounts, the invoice options' accounts (saved), the item card,
     ''' a cash sales invoice of 3 and a journal voucher of 40 from the cash account to rent, as a user makes them.
