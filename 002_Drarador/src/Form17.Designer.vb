@@ -175,11 +175,12 @@ Partial Class Form17
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(718, 109)
+        Me.Label32.Location = New System.Drawing.Point(102, 16)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(120, 20)
-        Me.Label32.TabIndex = 11
-        Me.Label32.Text = ""
+        Me.Label32.Size = New System.Drawing.Size(72, 20)
+        Me.Label32.TabIndex = 4
+        Me.Label32.Text = "من تاريخ"
+        Me.Label32.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label33
         '
@@ -199,11 +200,12 @@ Partial Class Form17
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(134, 210)
+        Me.Label35.Location = New System.Drawing.Point(102, 42)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(120, 20)
-        Me.Label35.TabIndex = 14
-        Me.Label35.Text = ""
+        Me.Label35.Size = New System.Drawing.Size(72, 20)
+        Me.Label35.TabIndex = 5
+        Me.Label35.Text = "إلى تاريخ"
+        Me.Label35.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'RadioButton2
         '
@@ -266,37 +268,43 @@ Partial Class Form17
         Me.GroupBox1.Controls.Add(Me.DateTimePicker2)
         Me.GroupBox1.Controls.Add(Me.DateTimePicker1)
         Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.Label32)
+        Me.GroupBox1.Controls.Add(Me.Label35)
         Me.GroupBox1.Location = New System.Drawing.Point(406, 442)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(220, 74)
+        Me.GroupBox1.Size = New System.Drawing.Size(180, 94)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.Text = ""
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(164, 20)
+        Me.RadioButton1.Location = New System.Drawing.Point(154, 68)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(48, 20)
+        Me.RadioButton1.Size = New System.Drawing.Size(20, 20)
         Me.RadioButton1.TabIndex = 0
         Me.RadioButton1.Text = ""
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(8, 20)
+        Me.DateTimePicker2.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DateTimePicker2.Location = New System.Drawing.Point(4, 42)
         Me.DateTimePicker2.Name = "DateTimePicker2"
-        Me.DateTimePicker2.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker2.TabIndex = 1
+        Me.DateTimePicker2.Size = New System.Drawing.Size(96, 20)
+        Me.DateTimePicker2.TabIndex = 2
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 46)
+        Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DateTimePicker1.Location = New System.Drawing.Point(4, 16)
         Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
-        Me.DateTimePicker1.TabIndex = 2
+        Me.DateTimePicker1.Size = New System.Drawing.Size(96, 20)
+        Me.DateTimePicker1.TabIndex = 1
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(164, 46)
+        Me.Label5.Location = New System.Drawing.Point(4, 68)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(48, 20)
         Me.Label5.TabIndex = 3
@@ -412,10 +420,8 @@ Partial Class Form17
         Me.Controls.Add(Me.Label30)
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.ListBox3)
-        Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label33)
         Me.Controls.Add(Me.Label34)
-        Me.Controls.Add(Me.Label35)
         Me.Controls.Add(Me.RadioButton2)
         Me.Controls.Add(Me.DataGrid1)
         Me.Controls.Add(Me.Button1)
