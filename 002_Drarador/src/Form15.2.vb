@@ -13,6 +13,7 @@ Partial Public Class Form15
         Try
 
             qq = 0
+            hasm = 0
             ' Table names cannot be SQL parameters, so the thrice-passed item name is concatenated
             ' into the query as its table name.
             d11 = Modify_table(maten) : d11 = Modify_table(d11) : d11 = Modify_table(d11)
@@ -276,6 +277,7 @@ Partial Public Class Form15
         Try
 
             qq = 0
+            hasm = 0
             ' RadioButton4 uses a prefix match on ddd. Both kinds set by RadioButton5 and
             ' RadioButton6 begin with that same text.
             If RadioButton4.Checked = True Then
