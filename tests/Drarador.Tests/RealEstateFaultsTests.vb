@@ -94,6 +94,27 @@ Public Class RealEstateFaultsTests
         Assert.Equal(12000D, CDec(due))
     End Sub
 
+    ' A rent contract double-clicked in the tenants' dues (Form161) opens in the rent contract screen Form144 on its
+    ' number (it opened the lease screen Form110, blank with "not found").
+    <Fact>
+    Public Sub ARentContractOfTheDuesOpensInItsOwnScreen()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfOpen Lease", Today, Today.AddYears(1))
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          Contract(k, "RfOpen Rent")
+                          Dim number = CStr(Rows("select * from drarador012 where taa03 = 'RfOpen Rent'").First()("taa01"))
+                          Dim d = CType(Opened("Form161", Sub() ProgramFixture.ClickMenu(f, "ButtonItem51")), Form161)
+                          d.DateTimePicker1.Value = Today.AddDays(-1) : d.DateTimePicker2.Value = Today.AddDays(1)
+                          d.ToolStripButton1.PerformClick()
+                          d.DataGridView2.CurrentCell = d.DataGridView2.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CStr(x.Cells("Column4").Value) = "RfOpen Rent").Cells("Column1")
+                          Dim shown = CType(Opened("Form144", Sub() DoubleClick(d.DataGridView2)), Form144)
+                          Assert.Equal(number, shown.ToolStripTextBox1.Text)
+                          Assert.Equal("RfOpen Rent", shown.ComboBox2.Text)
+                      End Sub)
+    End Sub
+
     ' Employees directory (Form123): a department saved on its tab is in the employee's department list, and two
     ' employees saved one after the other on the personal data tab keep the codes typed (the list was empty, 101
     ' became 104, and the second save took the department path: A1368).
@@ -163,6 +184,12 @@ Public Class RealEstateFaultsTests
                 ProgramFixture.CloseOpened(before)
             End Try
         End Using
+    End Sub
+
+    ' A double-click on the control, as the mouse raises it.
+    Private Shared Sub DoubleClick(c As Control)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)
+        c.GetType().GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
     ' The form of that type name that the action opens.
