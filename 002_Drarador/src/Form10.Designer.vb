@@ -531,7 +531,7 @@ Partial Class Form10
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 41
-        Me.Label33.Text = "اسم جزء العملة"
+        Me.Label33.Text = "الاجنبي"
         '
         'TextBox20
         '
@@ -546,7 +546,7 @@ Partial Class Form10
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(120, 20)
         Me.Label32.TabIndex = 43
-        Me.Label32.Text = ""
+        Me.Label32.Text = "أول رقم لسندات القبض"
         '
         'TextBox19
         '
@@ -599,35 +599,35 @@ Partial Class Form10
         Me.Panel4.Controls.Add(Me.RadioButton10)
         Me.Panel4.Location = New System.Drawing.Point(290, 251)
         Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(298, 32)
+        Me.Panel4.Size = New System.Drawing.Size(328, 32)
         Me.Panel4.TabIndex = 50
         '
         'RadioButton9
         '
         Me.RadioButton9.Location = New System.Drawing.Point(6, 6)
         Me.RadioButton9.Name = "RadioButton9"
-        Me.RadioButton9.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton9.Size = New System.Drawing.Size(210, 20)
         Me.RadioButton9.TabIndex = 0
         Me.RadioButton9.Text = "استثناء فواتير الاستيراد من المبيعات"
         '
         'RadioButton10
         '
-        Me.RadioButton10.Location = New System.Drawing.Point(152, 6)
+        Me.RadioButton10.Location = New System.Drawing.Point(222, 6)
         Me.RadioButton10.Name = "RadioButton10"
-        Me.RadioButton10.Size = New System.Drawing.Size(140, 20)
+        Me.RadioButton10.Size = New System.Drawing.Size(100, 20)
         Me.RadioButton10.TabIndex = 1
         Me.RadioButton10.Text = "كل الفواتير"
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(594, 251)
+        Me.TextBox22.Location = New System.Drawing.Point(624, 251)
         Me.TextBox22.Name = "TextBox22"
         Me.TextBox22.Size = New System.Drawing.Size(150, 20)
         Me.TextBox22.TabIndex = 51
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(750, 251)
+        Me.Label36.Location = New System.Drawing.Point(780, 251)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 52
@@ -643,7 +643,7 @@ Partial Class Form10
         '
         'ListBox6
         '
-        Me.ListBox6.Location = New System.Drawing.Point(594, 271)
+        Me.ListBox6.Location = New System.Drawing.Point(624, 271)
         Me.ListBox6.Name = "ListBox6"
         Me.ListBox6.Size = New System.Drawing.Size(250, 120)
         Me.ListBox6.TabIndex = 54
@@ -699,13 +699,13 @@ Partial Class Form10
         '
         Me.CheckBox5.Location = New System.Drawing.Point(154, 315)
         Me.CheckBox5.Name = "CheckBox5"
-        Me.CheckBox5.Size = New System.Drawing.Size(140, 20)
+        Me.CheckBox5.Size = New System.Drawing.Size(200, 20)
         Me.CheckBox5.TabIndex = 61
         Me.CheckBox5.Text = "طباعة اسم البرنامج بدل اسم المنشأة"
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(300, 315)
+        Me.CheckBox6.Location = New System.Drawing.Point(360, 315)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox6.TabIndex = 62
@@ -743,14 +743,14 @@ Partial Class Form10
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(446, 315)
+        Me.TextBox2.Location = New System.Drawing.Point(506, 315)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 65
         '
         'CheckBox7
         '
-        Me.CheckBox7.Location = New System.Drawing.Point(758, 315)
+        Me.CheckBox7.Location = New System.Drawing.Point(818, 315)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox7.TabIndex = 66
@@ -884,7 +884,7 @@ Partial Class Form10
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(602, 315)
+        Me.Label3.Location = New System.Drawing.Point(662, 315)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(150, 20)
         Me.Label3.TabIndex = 122
