@@ -227,465 +227,465 @@ Partial Class Form184
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(8, 58)
+        Me.Button9.Location = New System.Drawing.Point(240, 212)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(100, 26)
+        Me.Button9.Size = New System.Drawing.Size(50, 26)
         Me.Button9.TabIndex = 0
         Me.Button9.Text = "يسار"
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(114, 58)
+        Me.Button10.Location = New System.Drawing.Point(292, 212)
         Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(100, 26)
+        Me.Button10.Size = New System.Drawing.Size(50, 26)
         Me.Button10.TabIndex = 1
         Me.Button10.Text = "وسط"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(220, 58)
+        Me.Button11.Location = New System.Drawing.Point(344, 212)
         Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(100, 26)
+        Me.Button11.Size = New System.Drawing.Size(50, 26)
         Me.Button11.TabIndex = 2
         Me.Button11.Text = "يمين"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(326, 58)
+        Me.Button12.Location = New System.Drawing.Point(404, 212)
         Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(100, 26)
+        Me.Button12.Size = New System.Drawing.Size(50, 26)
         Me.Button12.TabIndex = 3
         Me.Button12.Text = "تسطير"
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(432, 58)
+        Me.Button13.Location = New System.Drawing.Point(456, 212)
         Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(100, 26)
+        Me.Button13.Size = New System.Drawing.Size(50, 26)
         Me.Button13.TabIndex = 4
         Me.Button13.Text = "مائل"
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(538, 58)
+        Me.Button14.Location = New System.Drawing.Point(508, 212)
         Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(100, 26)
+        Me.Button14.Size = New System.Drawing.Size(50, 26)
         Me.Button14.TabIndex = 5
         Me.Button14.Text = "عريض"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(644, 58)
+        Me.Label7.Location = New System.Drawing.Point(8, 215)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(120, 20)
+        Me.Label7.Size = New System.Drawing.Size(40, 20)
         Me.Label7.TabIndex = 6
         Me.Label7.Text = ""
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(770, 58)
+        Me.Label11.Location = New System.Drawing.Point(52, 215)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(120, 20)
+        Me.Label11.Size = New System.Drawing.Size(100, 20)
         Me.Label11.TabIndex = 7
         Me.Label11.Text = ""
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(8, 90)
+        Me.Button15.Location = New System.Drawing.Point(158, 212)
         Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(100, 26)
+        Me.Button15.Size = New System.Drawing.Size(76, 26)
         Me.Button15.TabIndex = 8
         Me.Button15.Text = "تطبيق الخط"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(114, 90)
+        Me.TextBox9.Location = New System.Drawing.Point(566, 215)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox9.Size = New System.Drawing.Size(58, 20)
         Me.TextBox9.TabIndex = 9
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(270, 90)
+        Me.TextBox10.Location = New System.Drawing.Point(630, 215)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox10.Size = New System.Drawing.Size(58, 20)
         Me.TextBox10.TabIndex = 10
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(426, 90)
+        Me.TextBox11.Location = New System.Drawing.Point(758, 215)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox11.Size = New System.Drawing.Size(58, 20)
         Me.TextBox11.TabIndex = 11
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(582, 90)
+        Me.TextBox12.Location = New System.Drawing.Point(694, 215)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox12.Size = New System.Drawing.Size(58, 20)
         Me.TextBox12.TabIndex = 12
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(738, 90)
+        Me.Button16.Location = New System.Drawing.Point(240, 242)
         Me.Button16.Name = "Button16"
-        Me.Button16.Size = New System.Drawing.Size(100, 26)
+        Me.Button16.Size = New System.Drawing.Size(50, 26)
         Me.Button16.TabIndex = 13
         Me.Button16.Text = "يسار"
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(844, 90)
+        Me.Button17.Location = New System.Drawing.Point(292, 242)
         Me.Button17.Name = "Button17"
-        Me.Button17.Size = New System.Drawing.Size(100, 26)
+        Me.Button17.Size = New System.Drawing.Size(50, 26)
         Me.Button17.TabIndex = 14
         Me.Button17.Text = "وسط"
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(8, 122)
+        Me.Button18.Location = New System.Drawing.Point(344, 242)
         Me.Button18.Name = "Button18"
-        Me.Button18.Size = New System.Drawing.Size(100, 26)
+        Me.Button18.Size = New System.Drawing.Size(50, 26)
         Me.Button18.TabIndex = 15
         Me.Button18.Text = "يمين"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(114, 122)
+        Me.Button19.Location = New System.Drawing.Point(404, 242)
         Me.Button19.Name = "Button19"
-        Me.Button19.Size = New System.Drawing.Size(100, 26)
+        Me.Button19.Size = New System.Drawing.Size(50, 26)
         Me.Button19.TabIndex = 16
         Me.Button19.Text = "تسطير"
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(220, 122)
+        Me.Button20.Location = New System.Drawing.Point(456, 242)
         Me.Button20.Name = "Button20"
-        Me.Button20.Size = New System.Drawing.Size(100, 26)
+        Me.Button20.Size = New System.Drawing.Size(50, 26)
         Me.Button20.TabIndex = 17
         Me.Button20.Text = "مائل"
         '
         'Button21
         '
-        Me.Button21.Location = New System.Drawing.Point(326, 122)
+        Me.Button21.Location = New System.Drawing.Point(508, 242)
         Me.Button21.Name = "Button21"
-        Me.Button21.Size = New System.Drawing.Size(100, 26)
+        Me.Button21.Size = New System.Drawing.Size(50, 26)
         Me.Button21.TabIndex = 18
         Me.Button21.Text = "عريض"
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(432, 122)
+        Me.Label12.Location = New System.Drawing.Point(8, 245)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(120, 20)
+        Me.Label12.Size = New System.Drawing.Size(40, 20)
         Me.Label12.TabIndex = 19
         Me.Label12.Text = ""
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(558, 122)
+        Me.Label13.Location = New System.Drawing.Point(52, 245)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(120, 20)
+        Me.Label13.Size = New System.Drawing.Size(100, 20)
         Me.Label13.TabIndex = 20
         Me.Label13.Text = ""
         '
         'Button22
         '
-        Me.Button22.Location = New System.Drawing.Point(684, 122)
+        Me.Button22.Location = New System.Drawing.Point(158, 242)
         Me.Button22.Name = "Button22"
-        Me.Button22.Size = New System.Drawing.Size(100, 26)
+        Me.Button22.Size = New System.Drawing.Size(76, 26)
         Me.Button22.TabIndex = 21
         Me.Button22.Text = "تطبيق الخط"
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(790, 122)
+        Me.TextBox13.Location = New System.Drawing.Point(566, 245)
         Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox13.Size = New System.Drawing.Size(58, 20)
         Me.TextBox13.TabIndex = 22
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(8, 154)
+        Me.TextBox14.Location = New System.Drawing.Point(630, 245)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox14.Size = New System.Drawing.Size(58, 20)
         Me.TextBox14.TabIndex = 23
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(164, 154)
+        Me.TextBox15.Location = New System.Drawing.Point(758, 245)
         Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox15.Size = New System.Drawing.Size(58, 20)
         Me.TextBox15.TabIndex = 24
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(320, 154)
+        Me.TextBox16.Location = New System.Drawing.Point(694, 245)
         Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox16.Size = New System.Drawing.Size(58, 20)
         Me.TextBox16.TabIndex = 25
         '
         'Button23
         '
-        Me.Button23.Location = New System.Drawing.Point(476, 154)
+        Me.Button23.Location = New System.Drawing.Point(240, 272)
         Me.Button23.Name = "Button23"
-        Me.Button23.Size = New System.Drawing.Size(100, 26)
+        Me.Button23.Size = New System.Drawing.Size(50, 26)
         Me.Button23.TabIndex = 26
         Me.Button23.Text = "يسار"
         '
         'Button24
         '
-        Me.Button24.Location = New System.Drawing.Point(582, 154)
+        Me.Button24.Location = New System.Drawing.Point(292, 272)
         Me.Button24.Name = "Button24"
-        Me.Button24.Size = New System.Drawing.Size(100, 26)
+        Me.Button24.Size = New System.Drawing.Size(50, 26)
         Me.Button24.TabIndex = 27
         Me.Button24.Text = "وسط"
         '
         'Button25
         '
-        Me.Button25.Location = New System.Drawing.Point(688, 154)
+        Me.Button25.Location = New System.Drawing.Point(344, 272)
         Me.Button25.Name = "Button25"
-        Me.Button25.Size = New System.Drawing.Size(100, 26)
+        Me.Button25.Size = New System.Drawing.Size(50, 26)
         Me.Button25.TabIndex = 28
         Me.Button25.Text = "يمين"
         '
         'Button26
         '
-        Me.Button26.Location = New System.Drawing.Point(794, 154)
+        Me.Button26.Location = New System.Drawing.Point(404, 272)
         Me.Button26.Name = "Button26"
-        Me.Button26.Size = New System.Drawing.Size(100, 26)
+        Me.Button26.Size = New System.Drawing.Size(50, 26)
         Me.Button26.TabIndex = 29
         Me.Button26.Text = "تسطير"
         '
         'Button27
         '
-        Me.Button27.Location = New System.Drawing.Point(8, 186)
+        Me.Button27.Location = New System.Drawing.Point(456, 272)
         Me.Button27.Name = "Button27"
-        Me.Button27.Size = New System.Drawing.Size(100, 26)
+        Me.Button27.Size = New System.Drawing.Size(50, 26)
         Me.Button27.TabIndex = 30
         Me.Button27.Text = "مائل"
         '
         'Button28
         '
-        Me.Button28.Location = New System.Drawing.Point(114, 186)
+        Me.Button28.Location = New System.Drawing.Point(508, 272)
         Me.Button28.Name = "Button28"
-        Me.Button28.Size = New System.Drawing.Size(100, 26)
+        Me.Button28.Size = New System.Drawing.Size(50, 26)
         Me.Button28.TabIndex = 31
         Me.Button28.Text = "عريض"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(220, 186)
+        Me.Label14.Location = New System.Drawing.Point(8, 275)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(120, 20)
+        Me.Label14.Size = New System.Drawing.Size(40, 20)
         Me.Label14.TabIndex = 32
         Me.Label14.Text = ""
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(346, 186)
+        Me.Label15.Location = New System.Drawing.Point(52, 275)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(120, 20)
+        Me.Label15.Size = New System.Drawing.Size(100, 20)
         Me.Label15.TabIndex = 33
         Me.Label15.Text = ""
         '
         'Button29
         '
-        Me.Button29.Location = New System.Drawing.Point(472, 186)
+        Me.Button29.Location = New System.Drawing.Point(158, 272)
         Me.Button29.Name = "Button29"
-        Me.Button29.Size = New System.Drawing.Size(100, 26)
+        Me.Button29.Size = New System.Drawing.Size(76, 26)
         Me.Button29.TabIndex = 34
         Me.Button29.Text = "تطبيق الخط"
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(578, 186)
+        Me.TextBox17.Location = New System.Drawing.Point(566, 275)
         Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox17.Size = New System.Drawing.Size(58, 20)
         Me.TextBox17.TabIndex = 35
         '
         'TextBox18
         '
-        Me.TextBox18.Location = New System.Drawing.Point(734, 186)
+        Me.TextBox18.Location = New System.Drawing.Point(630, 275)
         Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox18.Size = New System.Drawing.Size(58, 20)
         Me.TextBox18.TabIndex = 36
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(8, 218)
+        Me.TextBox19.Location = New System.Drawing.Point(758, 275)
         Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox19.Size = New System.Drawing.Size(58, 20)
         Me.TextBox19.TabIndex = 37
         '
         'TextBox20
         '
-        Me.TextBox20.Location = New System.Drawing.Point(164, 218)
+        Me.TextBox20.Location = New System.Drawing.Point(694, 275)
         Me.TextBox20.Name = "TextBox20"
-        Me.TextBox20.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox20.Size = New System.Drawing.Size(58, 20)
         Me.TextBox20.TabIndex = 38
         '
         'Button30
         '
-        Me.Button30.Location = New System.Drawing.Point(320, 218)
+        Me.Button30.Location = New System.Drawing.Point(240, 302)
         Me.Button30.Name = "Button30"
-        Me.Button30.Size = New System.Drawing.Size(100, 26)
+        Me.Button30.Size = New System.Drawing.Size(50, 26)
         Me.Button30.TabIndex = 39
         Me.Button30.Text = "يسار"
         '
         'Button31
         '
-        Me.Button31.Location = New System.Drawing.Point(426, 218)
+        Me.Button31.Location = New System.Drawing.Point(292, 302)
         Me.Button31.Name = "Button31"
-        Me.Button31.Size = New System.Drawing.Size(100, 26)
+        Me.Button31.Size = New System.Drawing.Size(50, 26)
         Me.Button31.TabIndex = 40
         Me.Button31.Text = "وسط"
         '
         'Button32
         '
-        Me.Button32.Location = New System.Drawing.Point(532, 218)
+        Me.Button32.Location = New System.Drawing.Point(344, 302)
         Me.Button32.Name = "Button32"
-        Me.Button32.Size = New System.Drawing.Size(100, 26)
+        Me.Button32.Size = New System.Drawing.Size(50, 26)
         Me.Button32.TabIndex = 41
         Me.Button32.Text = "يمين"
         '
         'Button33
         '
-        Me.Button33.Location = New System.Drawing.Point(638, 218)
+        Me.Button33.Location = New System.Drawing.Point(404, 302)
         Me.Button33.Name = "Button33"
-        Me.Button33.Size = New System.Drawing.Size(100, 26)
+        Me.Button33.Size = New System.Drawing.Size(50, 26)
         Me.Button33.TabIndex = 42
         Me.Button33.Text = "تسطير"
         '
         'Button34
         '
-        Me.Button34.Location = New System.Drawing.Point(744, 218)
+        Me.Button34.Location = New System.Drawing.Point(456, 302)
         Me.Button34.Name = "Button34"
-        Me.Button34.Size = New System.Drawing.Size(100, 26)
+        Me.Button34.Size = New System.Drawing.Size(50, 26)
         Me.Button34.TabIndex = 43
         Me.Button34.Text = "مائل"
         '
         'Button35
         '
-        Me.Button35.Location = New System.Drawing.Point(850, 218)
+        Me.Button35.Location = New System.Drawing.Point(508, 302)
         Me.Button35.Name = "Button35"
-        Me.Button35.Size = New System.Drawing.Size(100, 26)
+        Me.Button35.Size = New System.Drawing.Size(50, 26)
         Me.Button35.TabIndex = 44
         Me.Button35.Text = "عريض"
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(8, 250)
+        Me.Label16.Location = New System.Drawing.Point(8, 305)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(120, 20)
+        Me.Label16.Size = New System.Drawing.Size(40, 20)
         Me.Label16.TabIndex = 45
         Me.Label16.Text = ""
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(134, 250)
+        Me.Label17.Location = New System.Drawing.Point(52, 305)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(120, 20)
+        Me.Label17.Size = New System.Drawing.Size(100, 20)
         Me.Label17.TabIndex = 46
         Me.Label17.Text = ""
         '
         'Button36
         '
-        Me.Button36.Location = New System.Drawing.Point(260, 250)
+        Me.Button36.Location = New System.Drawing.Point(158, 302)
         Me.Button36.Name = "Button36"
-        Me.Button36.Size = New System.Drawing.Size(100, 26)
+        Me.Button36.Size = New System.Drawing.Size(76, 26)
         Me.Button36.TabIndex = 47
         Me.Button36.Text = "تطبيق الخط"
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(366, 250)
+        Me.TextBox21.Location = New System.Drawing.Point(566, 305)
         Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox21.Size = New System.Drawing.Size(58, 20)
         Me.TextBox21.TabIndex = 48
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(522, 250)
+        Me.TextBox22.Location = New System.Drawing.Point(630, 305)
         Me.TextBox22.Name = "TextBox22"
-        Me.TextBox22.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox22.Size = New System.Drawing.Size(58, 20)
         Me.TextBox22.TabIndex = 49
         '
         'TextBox23
         '
-        Me.TextBox23.Location = New System.Drawing.Point(678, 250)
+        Me.TextBox23.Location = New System.Drawing.Point(758, 305)
         Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox23.Size = New System.Drawing.Size(58, 20)
         Me.TextBox23.TabIndex = 50
         '
         'TextBox24
         '
-        Me.TextBox24.Location = New System.Drawing.Point(8, 282)
+        Me.TextBox24.Location = New System.Drawing.Point(694, 305)
         Me.TextBox24.Name = "TextBox24"
-        Me.TextBox24.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox24.Size = New System.Drawing.Size(58, 20)
         Me.TextBox24.TabIndex = 51
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(164, 282)
+        Me.Label18.Location = New System.Drawing.Point(822, 305)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 20)
         Me.Label18.TabIndex = 52
-        Me.Label18.Text = "ارتفاع البيان"
+        Me.Label18.Text = "البيان"
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(290, 282)
+        Me.Label19.Location = New System.Drawing.Point(566, 128)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(120, 20)
+        Me.Label19.Size = New System.Drawing.Size(64, 20)
         Me.Label19.TabIndex = 53
-        Me.Label19.Text = ""
+        Me.Label19.Text = "هامش أيسر"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(416, 282)
+        Me.Label20.Location = New System.Drawing.Point(52, 128)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(120, 20)
+        Me.Label20.Size = New System.Drawing.Size(100, 20)
         Me.Label20.TabIndex = 54
-        Me.Label20.Text = ""
+        Me.Label20.Text = "الخط"
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(542, 282)
+        Me.Label21.Location = New System.Drawing.Point(8, 128)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(120, 20)
+        Me.Label21.Size = New System.Drawing.Size(44, 20)
         Me.Label21.TabIndex = 55
-        Me.Label21.Text = ""
+        Me.Label21.Text = "القياس"
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(668, 282)
+        Me.Label22.Location = New System.Drawing.Point(240, 128)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(120, 20)
+        Me.Label22.Size = New System.Drawing.Size(156, 20)
         Me.Label22.TabIndex = 56
-        Me.Label22.Text = ""
+        Me.Label22.Text = "المحاذاة"
         '
         'Label23
         '
-        Me.Label23.Location = New System.Drawing.Point(794, 282)
+        Me.Label23.Location = New System.Drawing.Point(404, 128)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(120, 20)
+        Me.Label23.Size = New System.Drawing.Size(156, 20)
         Me.Label23.TabIndex = 57
-        Me.Label23.Text = ""
+        Me.Label23.Text = "النمط"
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(8, 308)
+        Me.Label24.Location = New System.Drawing.Point(254, 58)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(120, 20)
+        Me.Label24.Size = New System.Drawing.Size(90, 20)
         Me.Label24.TabIndex = 58
-        Me.Label24.Text = ""
+        Me.Label24.Text = "ارتفاع الورقة"
         '
         'Button37
         '
-        Me.Button37.Location = New System.Drawing.Point(134, 308)
+        Me.Button37.Location = New System.Drawing.Point(240, 362)
         Me.Button37.Name = "Button37"
-        Me.Button37.Size = New System.Drawing.Size(100, 26)
+        Me.Button37.Size = New System.Drawing.Size(50, 26)
         Me.Button37.TabIndex = 59
         Me.Button37.Text = "يسار"
         '
@@ -777,15 +777,15 @@ Partial Class Form184
         '
         'Label144
         '
-        Me.Label144.Location = New System.Drawing.Point(240, 308)
+        Me.Label144.Location = New System.Drawing.Point(470, 92)
         Me.Label144.Name = "Label144"
-        Me.Label144.Size = New System.Drawing.Size(120, 20)
+        Me.Label144.Size = New System.Drawing.Size(80, 20)
         Me.Label144.TabIndex = 62
         Me.Label144.Text = "مسح الطابعة"
         '
         'Button408
         '
-        Me.Button408.Location = New System.Drawing.Point(366, 308)
+        Me.Button408.Location = New System.Drawing.Point(560, 88)
         Me.Button408.Name = "Button408"
         Me.Button408.Size = New System.Drawing.Size(100, 26)
         Me.Button408.TabIndex = 63
@@ -793,55 +793,55 @@ Partial Class Form184
         '
         'Label139
         '
-        Me.Label139.Location = New System.Drawing.Point(472, 308)
+        Me.Label139.Location = New System.Drawing.Point(926, 92)
         Me.Label139.Name = "Label139"
-        Me.Label139.Size = New System.Drawing.Size(120, 20)
+        Me.Label139.Size = New System.Drawing.Size(60, 20)
         Me.Label139.TabIndex = 64
         Me.Label139.Text = "الطابعة"
         '
         'Label138
         '
-        Me.Label138.Location = New System.Drawing.Point(598, 308)
+        Me.Label138.Location = New System.Drawing.Point(670, 92)
         Me.Label138.Name = "Label138"
-        Me.Label138.Size = New System.Drawing.Size(120, 20)
+        Me.Label138.Size = New System.Drawing.Size(250, 20)
         Me.Label138.TabIndex = 65
         Me.Label138.Text = ""
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(724, 308)
+        Me.Button2.Location = New System.Drawing.Point(240, 152)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(100, 26)
+        Me.Button2.Size = New System.Drawing.Size(50, 26)
         Me.Button2.TabIndex = 66
         Me.Button2.Text = "يسار"
         '
         'Button101
         '
-        Me.Button101.Location = New System.Drawing.Point(830, 308)
+        Me.Button101.Location = New System.Drawing.Point(292, 152)
         Me.Button101.Name = "Button101"
-        Me.Button101.Size = New System.Drawing.Size(100, 26)
+        Me.Button101.Size = New System.Drawing.Size(50, 26)
         Me.Button101.TabIndex = 67
         Me.Button101.Text = "وسط"
         '
         'Button102
         '
-        Me.Button102.Location = New System.Drawing.Point(8, 340)
+        Me.Button102.Location = New System.Drawing.Point(344, 152)
         Me.Button102.Name = "Button102"
-        Me.Button102.Size = New System.Drawing.Size(100, 26)
+        Me.Button102.Size = New System.Drawing.Size(50, 26)
         Me.Button102.TabIndex = 68
         Me.Button102.Text = "يمين"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(114, 340)
+        Me.Label3.Location = New System.Drawing.Point(822, 185)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 20)
         Me.Label3.TabIndex = 69
-        Me.Label3.Text = ""
+        Me.Label3.Text = "حرر في"
         '
         'CheckBox1
         '
-        Me.CheckBox1.Location = New System.Drawing.Point(240, 340)
+        Me.CheckBox1.Location = New System.Drawing.Point(570, 58)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(140, 20)
         Me.CheckBox1.TabIndex = 70
@@ -849,695 +849,695 @@ Partial Class Form184
         '
         'Button103
         '
-        Me.Button103.Location = New System.Drawing.Point(386, 340)
+        Me.Button103.Location = New System.Drawing.Point(404, 152)
         Me.Button103.Name = "Button103"
-        Me.Button103.Size = New System.Drawing.Size(100, 26)
+        Me.Button103.Size = New System.Drawing.Size(50, 26)
         Me.Button103.TabIndex = 71
         Me.Button103.Text = "تسطير"
         '
         'Button104
         '
-        Me.Button104.Location = New System.Drawing.Point(492, 340)
+        Me.Button104.Location = New System.Drawing.Point(456, 152)
         Me.Button104.Name = "Button104"
-        Me.Button104.Size = New System.Drawing.Size(100, 26)
+        Me.Button104.Size = New System.Drawing.Size(50, 26)
         Me.Button104.TabIndex = 72
         Me.Button104.Text = "مائل"
         '
         'Button105
         '
-        Me.Button105.Location = New System.Drawing.Point(598, 340)
+        Me.Button105.Location = New System.Drawing.Point(508, 152)
         Me.Button105.Name = "Button105"
-        Me.Button105.Size = New System.Drawing.Size(100, 26)
+        Me.Button105.Size = New System.Drawing.Size(50, 26)
         Me.Button105.TabIndex = 73
         Me.Button105.Text = "عريض"
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(704, 340)
+        Me.Label4.Location = New System.Drawing.Point(8, 155)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(120, 20)
+        Me.Label4.Size = New System.Drawing.Size(40, 20)
         Me.Label4.TabIndex = 74
         Me.Label4.Text = ""
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(830, 340)
+        Me.Label5.Location = New System.Drawing.Point(52, 155)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(120, 20)
+        Me.Label5.Size = New System.Drawing.Size(100, 20)
         Me.Label5.TabIndex = 75
         Me.Label5.Text = ""
         '
         'Button106
         '
-        Me.Button106.Location = New System.Drawing.Point(8, 372)
+        Me.Button106.Location = New System.Drawing.Point(158, 152)
         Me.Button106.Name = "Button106"
-        Me.Button106.Size = New System.Drawing.Size(100, 26)
+        Me.Button106.Size = New System.Drawing.Size(76, 26)
         Me.Button106.TabIndex = 76
         Me.Button106.Text = "تطبيق الخط"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(114, 372)
+        Me.ComboBox1.Location = New System.Drawing.Point(720, 58)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox1.Size = New System.Drawing.Size(200, 21)
         Me.ComboBox1.TabIndex = 77
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(270, 372)
+        Me.Label6.Location = New System.Drawing.Point(926, 58)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(120, 20)
+        Me.Label6.Size = New System.Drawing.Size(60, 20)
         Me.Label6.TabIndex = 78
         Me.Label6.Text = "اسم البطاقة"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(396, 372)
+        Me.TextBox2.Location = New System.Drawing.Point(566, 155)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox2.Size = New System.Drawing.Size(58, 20)
         Me.TextBox2.TabIndex = 79
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(552, 372)
+        Me.TextBox3.Location = New System.Drawing.Point(630, 155)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(58, 20)
         Me.TextBox3.TabIndex = 80
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(708, 372)
+        Me.TextBox5.Location = New System.Drawing.Point(758, 155)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox5.Size = New System.Drawing.Size(58, 20)
         Me.TextBox5.TabIndex = 81
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(8, 404)
+        Me.TextBox6.Location = New System.Drawing.Point(694, 155)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox6.Size = New System.Drawing.Size(58, 20)
         Me.TextBox6.TabIndex = 82
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(164, 404)
+        Me.Label8.Location = New System.Drawing.Point(822, 155)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(120, 20)
         Me.Label8.TabIndex = 83
-        Me.Label8.Text = "ارتفاع التاريخ"
+        Me.Label8.Text = "التاريخ"
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(290, 404)
+        Me.Label9.Location = New System.Drawing.Point(822, 215)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(120, 20)
         Me.Label9.TabIndex = 84
-        Me.Label9.Text = ""
+        Me.Label9.Text = "المستفيد"
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(416, 404)
+        Me.Label10.Location = New System.Drawing.Point(822, 245)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 85
-        Me.Label10.Text = ""
+        Me.Label10.Text = "المبلغ"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(542, 404)
+        Me.Label47.Location = New System.Drawing.Point(822, 275)
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(120, 20)
         Me.Label47.TabIndex = 86
-        Me.Label47.Text = ""
+        Me.Label47.Text = "مبلغ وقدره"
         '
         'Label48
         '
-        Me.Label48.Location = New System.Drawing.Point(668, 404)
+        Me.Label48.Location = New System.Drawing.Point(758, 128)
         Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(120, 20)
+        Me.Label48.Size = New System.Drawing.Size(64, 20)
         Me.Label48.TabIndex = 87
-        Me.Label48.Text = ""
+        Me.Label48.Text = "العرض"
         '
         'Label49
         '
-        Me.Label49.Location = New System.Drawing.Point(794, 404)
+        Me.Label49.Location = New System.Drawing.Point(694, 128)
         Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(120, 20)
+        Me.Label49.Size = New System.Drawing.Size(64, 20)
         Me.Label49.TabIndex = 88
-        Me.Label49.Text = ""
+        Me.Label49.Text = "الارتفاع"
         '
         'Label50
         '
-        Me.Label50.Location = New System.Drawing.Point(8, 430)
+        Me.Label50.Location = New System.Drawing.Point(630, 128)
         Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(120, 20)
+        Me.Label50.Size = New System.Drawing.Size(64, 20)
         Me.Label50.TabIndex = 89
-        Me.Label50.Text = ""
+        Me.Label50.Text = "هامش أعلى"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(134, 430)
+        Me.Button1.Location = New System.Drawing.Point(240, 182)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 26)
+        Me.Button1.Size = New System.Drawing.Size(50, 26)
         Me.Button1.TabIndex = 90
         Me.Button1.Text = "يسار"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(240, 430)
+        Me.Button3.Location = New System.Drawing.Point(292, 182)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(100, 26)
+        Me.Button3.Size = New System.Drawing.Size(50, 26)
         Me.Button3.TabIndex = 91
         Me.Button3.Text = "وسط"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(346, 430)
+        Me.Button4.Location = New System.Drawing.Point(344, 182)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(100, 26)
+        Me.Button4.Size = New System.Drawing.Size(50, 26)
         Me.Button4.TabIndex = 92
         Me.Button4.Text = "يمين"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(452, 430)
+        Me.Button5.Location = New System.Drawing.Point(404, 182)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(100, 26)
+        Me.Button5.Size = New System.Drawing.Size(50, 26)
         Me.Button5.TabIndex = 93
         Me.Button5.Text = "تسطير"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(558, 430)
+        Me.Button6.Location = New System.Drawing.Point(456, 182)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(100, 26)
+        Me.Button6.Size = New System.Drawing.Size(50, 26)
         Me.Button6.TabIndex = 94
         Me.Button6.Text = "مائل"
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(664, 430)
+        Me.Button7.Location = New System.Drawing.Point(508, 182)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(100, 26)
+        Me.Button7.Size = New System.Drawing.Size(50, 26)
         Me.Button7.TabIndex = 95
         Me.Button7.Text = "عريض"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(770, 430)
+        Me.Label1.Location = New System.Drawing.Point(8, 185)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(120, 20)
+        Me.Label1.Size = New System.Drawing.Size(40, 20)
         Me.Label1.TabIndex = 96
         Me.Label1.Text = ""
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 462)
+        Me.Label2.Location = New System.Drawing.Point(52, 185)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(120, 20)
+        Me.Label2.Size = New System.Drawing.Size(100, 20)
         Me.Label2.TabIndex = 97
         Me.Label2.Text = ""
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(134, 462)
+        Me.Button8.Location = New System.Drawing.Point(158, 182)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(100, 26)
+        Me.Button8.Size = New System.Drawing.Size(76, 26)
         Me.Button8.TabIndex = 98
         Me.Button8.Text = "تطبيق الخط"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(240, 462)
+        Me.TextBox1.Location = New System.Drawing.Point(566, 185)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(58, 20)
         Me.TextBox1.TabIndex = 99
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(396, 462)
+        Me.TextBox4.Location = New System.Drawing.Point(630, 185)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox4.Size = New System.Drawing.Size(58, 20)
         Me.TextBox4.TabIndex = 100
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(552, 462)
+        Me.TextBox7.Location = New System.Drawing.Point(758, 185)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox7.Size = New System.Drawing.Size(58, 20)
         Me.TextBox7.TabIndex = 101
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(708, 462)
+        Me.TextBox8.Location = New System.Drawing.Point(694, 185)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox8.Size = New System.Drawing.Size(58, 20)
         Me.TextBox8.TabIndex = 102
         '
         'Button38
         '
-        Me.Button38.Location = New System.Drawing.Point(864, 462)
+        Me.Button38.Location = New System.Drawing.Point(292, 362)
         Me.Button38.Name = "Button38"
-        Me.Button38.Size = New System.Drawing.Size(100, 26)
+        Me.Button38.Size = New System.Drawing.Size(50, 26)
         Me.Button38.TabIndex = 103
         Me.Button38.Text = "وسط"
         '
         'Button39
         '
-        Me.Button39.Location = New System.Drawing.Point(8, 494)
+        Me.Button39.Location = New System.Drawing.Point(344, 362)
         Me.Button39.Name = "Button39"
-        Me.Button39.Size = New System.Drawing.Size(100, 26)
+        Me.Button39.Size = New System.Drawing.Size(50, 26)
         Me.Button39.TabIndex = 104
         Me.Button39.Text = "يمين"
         '
         'Button40
         '
-        Me.Button40.Location = New System.Drawing.Point(114, 494)
+        Me.Button40.Location = New System.Drawing.Point(404, 362)
         Me.Button40.Name = "Button40"
-        Me.Button40.Size = New System.Drawing.Size(100, 26)
+        Me.Button40.Size = New System.Drawing.Size(50, 26)
         Me.Button40.TabIndex = 105
         Me.Button40.Text = "تسطير"
         '
         'Button41
         '
-        Me.Button41.Location = New System.Drawing.Point(220, 494)
+        Me.Button41.Location = New System.Drawing.Point(456, 362)
         Me.Button41.Name = "Button41"
-        Me.Button41.Size = New System.Drawing.Size(100, 26)
+        Me.Button41.Size = New System.Drawing.Size(50, 26)
         Me.Button41.TabIndex = 106
         Me.Button41.Text = "مائل"
         '
         'Button42
         '
-        Me.Button42.Location = New System.Drawing.Point(326, 494)
+        Me.Button42.Location = New System.Drawing.Point(508, 362)
         Me.Button42.Name = "Button42"
-        Me.Button42.Size = New System.Drawing.Size(100, 26)
+        Me.Button42.Size = New System.Drawing.Size(50, 26)
         Me.Button42.TabIndex = 107
         Me.Button42.Text = "عريض"
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(432, 494)
+        Me.Label25.Location = New System.Drawing.Point(8, 365)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(120, 20)
+        Me.Label25.Size = New System.Drawing.Size(40, 20)
         Me.Label25.TabIndex = 108
         Me.Label25.Text = ""
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(558, 494)
+        Me.Label26.Location = New System.Drawing.Point(52, 365)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(120, 20)
+        Me.Label26.Size = New System.Drawing.Size(100, 20)
         Me.Label26.TabIndex = 109
         Me.Label26.Text = ""
         '
         'Button43
         '
-        Me.Button43.Location = New System.Drawing.Point(684, 494)
+        Me.Button43.Location = New System.Drawing.Point(158, 362)
         Me.Button43.Name = "Button43"
-        Me.Button43.Size = New System.Drawing.Size(100, 26)
+        Me.Button43.Size = New System.Drawing.Size(76, 26)
         Me.Button43.TabIndex = 110
         Me.Button43.Text = "تطبيق الخط"
         '
         'TextBox25
         '
-        Me.TextBox25.Location = New System.Drawing.Point(790, 494)
+        Me.TextBox25.Location = New System.Drawing.Point(566, 365)
         Me.TextBox25.Name = "TextBox25"
-        Me.TextBox25.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox25.Size = New System.Drawing.Size(58, 20)
         Me.TextBox25.TabIndex = 111
         '
         'TextBox26
         '
-        Me.TextBox26.Location = New System.Drawing.Point(8, 526)
+        Me.TextBox26.Location = New System.Drawing.Point(630, 365)
         Me.TextBox26.Name = "TextBox26"
-        Me.TextBox26.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox26.Size = New System.Drawing.Size(58, 20)
         Me.TextBox26.TabIndex = 112
         '
         'TextBox27
         '
-        Me.TextBox27.Location = New System.Drawing.Point(164, 526)
+        Me.TextBox27.Location = New System.Drawing.Point(758, 365)
         Me.TextBox27.Name = "TextBox27"
-        Me.TextBox27.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox27.Size = New System.Drawing.Size(58, 20)
         Me.TextBox27.TabIndex = 113
         '
         'TextBox28
         '
-        Me.TextBox28.Location = New System.Drawing.Point(320, 526)
+        Me.TextBox28.Location = New System.Drawing.Point(694, 365)
         Me.TextBox28.Name = "TextBox28"
-        Me.TextBox28.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox28.Size = New System.Drawing.Size(58, 20)
         Me.TextBox28.TabIndex = 114
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(476, 526)
+        Me.Label27.Location = New System.Drawing.Point(822, 365)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(120, 20)
         Me.Label27.TabIndex = 115
-        Me.Label27.Text = "ارتفاع حقل إضافي 1"
+        Me.Label27.Text = "حقل إضافي 1"
         '
         'Button44
         '
-        Me.Button44.Location = New System.Drawing.Point(602, 526)
+        Me.Button44.Location = New System.Drawing.Point(240, 392)
         Me.Button44.Name = "Button44"
-        Me.Button44.Size = New System.Drawing.Size(100, 26)
+        Me.Button44.Size = New System.Drawing.Size(50, 26)
         Me.Button44.TabIndex = 116
         Me.Button44.Text = "يسار"
         '
         'Button45
         '
-        Me.Button45.Location = New System.Drawing.Point(708, 526)
+        Me.Button45.Location = New System.Drawing.Point(292, 392)
         Me.Button45.Name = "Button45"
-        Me.Button45.Size = New System.Drawing.Size(100, 26)
+        Me.Button45.Size = New System.Drawing.Size(50, 26)
         Me.Button45.TabIndex = 117
         Me.Button45.Text = "وسط"
         '
         'Button46
         '
-        Me.Button46.Location = New System.Drawing.Point(814, 526)
+        Me.Button46.Location = New System.Drawing.Point(344, 392)
         Me.Button46.Name = "Button46"
-        Me.Button46.Size = New System.Drawing.Size(100, 26)
+        Me.Button46.Size = New System.Drawing.Size(50, 26)
         Me.Button46.TabIndex = 118
         Me.Button46.Text = "يمين"
         '
         'Button47
         '
-        Me.Button47.Location = New System.Drawing.Point(8, 558)
+        Me.Button47.Location = New System.Drawing.Point(404, 392)
         Me.Button47.Name = "Button47"
-        Me.Button47.Size = New System.Drawing.Size(100, 26)
+        Me.Button47.Size = New System.Drawing.Size(50, 26)
         Me.Button47.TabIndex = 119
         Me.Button47.Text = "تسطير"
         '
         'Button48
         '
-        Me.Button48.Location = New System.Drawing.Point(114, 558)
+        Me.Button48.Location = New System.Drawing.Point(456, 392)
         Me.Button48.Name = "Button48"
-        Me.Button48.Size = New System.Drawing.Size(100, 26)
+        Me.Button48.Size = New System.Drawing.Size(50, 26)
         Me.Button48.TabIndex = 120
         Me.Button48.Text = "مائل"
         '
         'Button49
         '
-        Me.Button49.Location = New System.Drawing.Point(220, 558)
+        Me.Button49.Location = New System.Drawing.Point(508, 392)
         Me.Button49.Name = "Button49"
-        Me.Button49.Size = New System.Drawing.Size(100, 26)
+        Me.Button49.Size = New System.Drawing.Size(50, 26)
         Me.Button49.TabIndex = 121
         Me.Button49.Text = "عريض"
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(326, 558)
+        Me.Label28.Location = New System.Drawing.Point(8, 395)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(120, 20)
+        Me.Label28.Size = New System.Drawing.Size(40, 20)
         Me.Label28.TabIndex = 122
         Me.Label28.Text = ""
         '
         'Label29
         '
-        Me.Label29.Location = New System.Drawing.Point(452, 558)
+        Me.Label29.Location = New System.Drawing.Point(52, 395)
         Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(120, 20)
+        Me.Label29.Size = New System.Drawing.Size(100, 20)
         Me.Label29.TabIndex = 123
         Me.Label29.Text = ""
         '
         'Button50
         '
-        Me.Button50.Location = New System.Drawing.Point(578, 558)
+        Me.Button50.Location = New System.Drawing.Point(158, 392)
         Me.Button50.Name = "Button50"
-        Me.Button50.Size = New System.Drawing.Size(100, 26)
+        Me.Button50.Size = New System.Drawing.Size(76, 26)
         Me.Button50.TabIndex = 124
         Me.Button50.Text = "تطبيق الخط"
         '
         'TextBox29
         '
-        Me.TextBox29.Location = New System.Drawing.Point(684, 558)
+        Me.TextBox29.Location = New System.Drawing.Point(566, 395)
         Me.TextBox29.Name = "TextBox29"
-        Me.TextBox29.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox29.Size = New System.Drawing.Size(58, 20)
         Me.TextBox29.TabIndex = 125
         '
         'TextBox30
         '
-        Me.TextBox30.Location = New System.Drawing.Point(8, 590)
+        Me.TextBox30.Location = New System.Drawing.Point(630, 395)
         Me.TextBox30.Name = "TextBox30"
-        Me.TextBox30.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox30.Size = New System.Drawing.Size(58, 20)
         Me.TextBox30.TabIndex = 126
         '
         'TextBox31
         '
-        Me.TextBox31.Location = New System.Drawing.Point(164, 590)
+        Me.TextBox31.Location = New System.Drawing.Point(758, 395)
         Me.TextBox31.Name = "TextBox31"
-        Me.TextBox31.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox31.Size = New System.Drawing.Size(58, 20)
         Me.TextBox31.TabIndex = 127
         '
         'TextBox32
         '
-        Me.TextBox32.Location = New System.Drawing.Point(320, 590)
+        Me.TextBox32.Location = New System.Drawing.Point(694, 395)
         Me.TextBox32.Name = "TextBox32"
-        Me.TextBox32.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox32.Size = New System.Drawing.Size(58, 20)
         Me.TextBox32.TabIndex = 128
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(476, 590)
+        Me.Label30.Location = New System.Drawing.Point(822, 395)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(120, 20)
         Me.Label30.TabIndex = 129
-        Me.Label30.Text = "ارتفاع حقل إضافي 2"
+        Me.Label30.Text = "حقل إضافي 2"
         '
         'Button51
         '
-        Me.Button51.Location = New System.Drawing.Point(602, 590)
+        Me.Button51.Location = New System.Drawing.Point(240, 422)
         Me.Button51.Name = "Button51"
-        Me.Button51.Size = New System.Drawing.Size(100, 26)
+        Me.Button51.Size = New System.Drawing.Size(50, 26)
         Me.Button51.TabIndex = 130
         Me.Button51.Text = "يسار"
         '
         'Button52
         '
-        Me.Button52.Location = New System.Drawing.Point(708, 590)
+        Me.Button52.Location = New System.Drawing.Point(292, 422)
         Me.Button52.Name = "Button52"
-        Me.Button52.Size = New System.Drawing.Size(100, 26)
+        Me.Button52.Size = New System.Drawing.Size(50, 26)
         Me.Button52.TabIndex = 131
         Me.Button52.Text = "وسط"
         '
         'Button53
         '
-        Me.Button53.Location = New System.Drawing.Point(814, 590)
+        Me.Button53.Location = New System.Drawing.Point(344, 422)
         Me.Button53.Name = "Button53"
-        Me.Button53.Size = New System.Drawing.Size(100, 26)
+        Me.Button53.Size = New System.Drawing.Size(50, 26)
         Me.Button53.TabIndex = 132
         Me.Button53.Text = "يمين"
         '
         'Button54
         '
-        Me.Button54.Location = New System.Drawing.Point(8, 622)
+        Me.Button54.Location = New System.Drawing.Point(404, 422)
         Me.Button54.Name = "Button54"
-        Me.Button54.Size = New System.Drawing.Size(100, 26)
+        Me.Button54.Size = New System.Drawing.Size(50, 26)
         Me.Button54.TabIndex = 133
         Me.Button54.Text = "تسطير"
         '
         'Button55
         '
-        Me.Button55.Location = New System.Drawing.Point(114, 622)
+        Me.Button55.Location = New System.Drawing.Point(456, 422)
         Me.Button55.Name = "Button55"
-        Me.Button55.Size = New System.Drawing.Size(100, 26)
+        Me.Button55.Size = New System.Drawing.Size(50, 26)
         Me.Button55.TabIndex = 134
         Me.Button55.Text = "مائل"
         '
         'Button56
         '
-        Me.Button56.Location = New System.Drawing.Point(220, 622)
+        Me.Button56.Location = New System.Drawing.Point(508, 422)
         Me.Button56.Name = "Button56"
-        Me.Button56.Size = New System.Drawing.Size(100, 26)
+        Me.Button56.Size = New System.Drawing.Size(50, 26)
         Me.Button56.TabIndex = 135
         Me.Button56.Text = "عريض"
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(326, 622)
+        Me.Label31.Location = New System.Drawing.Point(8, 425)
         Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(120, 20)
+        Me.Label31.Size = New System.Drawing.Size(40, 20)
         Me.Label31.TabIndex = 136
         Me.Label31.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(452, 622)
+        Me.Label32.Location = New System.Drawing.Point(52, 425)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(120, 20)
+        Me.Label32.Size = New System.Drawing.Size(100, 20)
         Me.Label32.TabIndex = 137
         Me.Label32.Text = ""
         '
         'Button57
         '
-        Me.Button57.Location = New System.Drawing.Point(578, 622)
+        Me.Button57.Location = New System.Drawing.Point(158, 422)
         Me.Button57.Name = "Button57"
-        Me.Button57.Size = New System.Drawing.Size(100, 26)
+        Me.Button57.Size = New System.Drawing.Size(76, 26)
         Me.Button57.TabIndex = 138
         Me.Button57.Text = "تطبيق الخط"
         '
         'TextBox33
         '
-        Me.TextBox33.Location = New System.Drawing.Point(684, 622)
+        Me.TextBox33.Location = New System.Drawing.Point(566, 425)
         Me.TextBox33.Name = "TextBox33"
-        Me.TextBox33.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox33.Size = New System.Drawing.Size(58, 20)
         Me.TextBox33.TabIndex = 139
         '
         'TextBox34
         '
-        Me.TextBox34.Location = New System.Drawing.Point(8, 654)
+        Me.TextBox34.Location = New System.Drawing.Point(630, 425)
         Me.TextBox34.Name = "TextBox34"
-        Me.TextBox34.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox34.Size = New System.Drawing.Size(58, 20)
         Me.TextBox34.TabIndex = 140
         '
         'TextBox35
         '
-        Me.TextBox35.Location = New System.Drawing.Point(164, 654)
+        Me.TextBox35.Location = New System.Drawing.Point(758, 425)
         Me.TextBox35.Name = "TextBox35"
-        Me.TextBox35.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox35.Size = New System.Drawing.Size(58, 20)
         Me.TextBox35.TabIndex = 141
         '
         'TextBox36
         '
-        Me.TextBox36.Location = New System.Drawing.Point(320, 654)
+        Me.TextBox36.Location = New System.Drawing.Point(694, 425)
         Me.TextBox36.Name = "TextBox36"
-        Me.TextBox36.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox36.Size = New System.Drawing.Size(58, 20)
         Me.TextBox36.TabIndex = 142
         '
         'Label33
         '
-        Me.Label33.Location = New System.Drawing.Point(476, 654)
+        Me.Label33.Location = New System.Drawing.Point(822, 425)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(120, 20)
         Me.Label33.TabIndex = 143
-        Me.Label33.Text = "ارتفاع حقل إضافي 3"
+        Me.Label33.Text = "حقل إضافي 3"
         '
         'Button58
         '
-        Me.Button58.Location = New System.Drawing.Point(602, 654)
+        Me.Button58.Location = New System.Drawing.Point(240, 332)
         Me.Button58.Name = "Button58"
-        Me.Button58.Size = New System.Drawing.Size(100, 26)
+        Me.Button58.Size = New System.Drawing.Size(50, 26)
         Me.Button58.TabIndex = 144
         Me.Button58.Text = "يسار"
         '
         'Button59
         '
-        Me.Button59.Location = New System.Drawing.Point(708, 654)
+        Me.Button59.Location = New System.Drawing.Point(292, 332)
         Me.Button59.Name = "Button59"
-        Me.Button59.Size = New System.Drawing.Size(100, 26)
+        Me.Button59.Size = New System.Drawing.Size(50, 26)
         Me.Button59.TabIndex = 145
         Me.Button59.Text = "وسط"
         '
         'Button60
         '
-        Me.Button60.Location = New System.Drawing.Point(814, 654)
+        Me.Button60.Location = New System.Drawing.Point(344, 332)
         Me.Button60.Name = "Button60"
-        Me.Button60.Size = New System.Drawing.Size(100, 26)
+        Me.Button60.Size = New System.Drawing.Size(50, 26)
         Me.Button60.TabIndex = 146
         Me.Button60.Text = "يمين"
         '
         'Button61
         '
-        Me.Button61.Location = New System.Drawing.Point(8, 686)
+        Me.Button61.Location = New System.Drawing.Point(404, 332)
         Me.Button61.Name = "Button61"
-        Me.Button61.Size = New System.Drawing.Size(100, 26)
+        Me.Button61.Size = New System.Drawing.Size(50, 26)
         Me.Button61.TabIndex = 147
         Me.Button61.Text = "تسطير"
         '
         'Button62
         '
-        Me.Button62.Location = New System.Drawing.Point(114, 686)
+        Me.Button62.Location = New System.Drawing.Point(456, 332)
         Me.Button62.Name = "Button62"
-        Me.Button62.Size = New System.Drawing.Size(100, 26)
+        Me.Button62.Size = New System.Drawing.Size(50, 26)
         Me.Button62.TabIndex = 148
         Me.Button62.Text = "مائل"
         '
         'Button63
         '
-        Me.Button63.Location = New System.Drawing.Point(220, 686)
+        Me.Button63.Location = New System.Drawing.Point(508, 332)
         Me.Button63.Name = "Button63"
-        Me.Button63.Size = New System.Drawing.Size(100, 26)
+        Me.Button63.Size = New System.Drawing.Size(50, 26)
         Me.Button63.TabIndex = 149
         Me.Button63.Text = "عريض"
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(326, 686)
+        Me.Label34.Location = New System.Drawing.Point(8, 335)
         Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(120, 20)
+        Me.Label34.Size = New System.Drawing.Size(40, 20)
         Me.Label34.TabIndex = 150
         Me.Label34.Text = ""
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(452, 686)
+        Me.Label35.Location = New System.Drawing.Point(52, 335)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(120, 20)
+        Me.Label35.Size = New System.Drawing.Size(100, 20)
         Me.Label35.TabIndex = 151
         Me.Label35.Text = ""
         '
         'Button64
         '
-        Me.Button64.Location = New System.Drawing.Point(578, 686)
+        Me.Button64.Location = New System.Drawing.Point(158, 332)
         Me.Button64.Name = "Button64"
-        Me.Button64.Size = New System.Drawing.Size(100, 26)
+        Me.Button64.Size = New System.Drawing.Size(76, 26)
         Me.Button64.TabIndex = 152
         Me.Button64.Text = "تطبيق الخط"
         '
         'TextBox37
         '
-        Me.TextBox37.Location = New System.Drawing.Point(684, 686)
+        Me.TextBox37.Location = New System.Drawing.Point(566, 335)
         Me.TextBox37.Name = "TextBox37"
-        Me.TextBox37.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox37.Size = New System.Drawing.Size(58, 20)
         Me.TextBox37.TabIndex = 153
         '
         'TextBox38
         '
-        Me.TextBox38.Location = New System.Drawing.Point(8, 718)
+        Me.TextBox38.Location = New System.Drawing.Point(630, 335)
         Me.TextBox38.Name = "TextBox38"
-        Me.TextBox38.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox38.Size = New System.Drawing.Size(58, 20)
         Me.TextBox38.TabIndex = 154
         '
         'TextBox39
         '
-        Me.TextBox39.Location = New System.Drawing.Point(164, 718)
+        Me.TextBox39.Location = New System.Drawing.Point(758, 335)
         Me.TextBox39.Name = "TextBox39"
-        Me.TextBox39.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox39.Size = New System.Drawing.Size(58, 20)
         Me.TextBox39.TabIndex = 155
         '
         'TextBox40
         '
-        Me.TextBox40.Location = New System.Drawing.Point(320, 718)
+        Me.TextBox40.Location = New System.Drawing.Point(694, 335)
         Me.TextBox40.Name = "TextBox40"
-        Me.TextBox40.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox40.Size = New System.Drawing.Size(58, 20)
         Me.TextBox40.TabIndex = 156
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(476, 718)
+        Me.Label36.Location = New System.Drawing.Point(822, 335)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(120, 20)
         Me.Label36.TabIndex = 157
-        Me.Label36.Text = "ارتفاع ملاحظة الصرف"
+        Me.Label36.Text = "ملاحظة الصرف"
         '
         'TextBox41
         '
-        Me.TextBox41.Location = New System.Drawing.Point(602, 718)
+        Me.TextBox41.Location = New System.Drawing.Point(8, 58)
         Me.TextBox41.Name = "TextBox41"
-        Me.TextBox41.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox41.Size = New System.Drawing.Size(58, 20)
         Me.TextBox41.TabIndex = 158
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(758, 718)
+        Me.Label37.Location = New System.Drawing.Point(72, 58)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(120, 20)
+        Me.Label37.Size = New System.Drawing.Size(90, 20)
         Me.Label37.TabIndex = 159
         Me.Label37.Text = "عرض الورقة"
         '
         'TextBox42
         '
-        Me.TextBox42.Location = New System.Drawing.Point(8, 744)
+        Me.TextBox42.Location = New System.Drawing.Point(190, 58)
         Me.TextBox42.Name = "TextBox42"
-        Me.TextBox42.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox42.Size = New System.Drawing.Size(58, 20)
         Me.TextBox42.TabIndex = 160
         '
         'ToolTip1
@@ -1555,7 +1555,7 @@ Partial Class Form184
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 720)
+        Me.ClientSize = New System.Drawing.Size(994, 460)
         Me.Controls.Add(Me.Button9)
         Me.Controls.Add(Me.Button10)
         Me.Controls.Add(Me.Button11)
