@@ -8,12 +8,19 @@ Partial Public Class form253
         Try
             DataGridView1.EndEdit()
             Dim idx As Integer
+            Dim M1, M2 As String
+            Dim D1, D2, D3 As String
+            Dim Prev, Prev2, BPrev, BPrev2, Prev3, Prev4 As Decimal
             Try
                 idx = DataGridView1.CurrentRow.Index.ToString
                 i_kode = DataGridView1.Rows(idx).Cells("Column1").Value.ToString
+                M1 = DataGridView1.Rows(idx).Cells("Column4").Value.ToString
             Catch ex As Exception
                 Exit Sub
             End Try
+            ' The date is passed as a yyyy/MM/dd string, and the purchase queries below compare
+            ' bdate against it.
+            D1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             ' The line's units go in ToolStripComboBox1; choosing the first one writes the price
             ' levels into the menu items, as Form263 does.
             ToolStripComboBox1.Items.Clear()
@@ -32,6 +39,205 @@ Partial Public Class form253
                 ToolStripComboBox1.Items.Add(data_row11("unite2"))
                 ToolStripComboBox1.Items.Add(data_row11("unite3"))
                 ToolStripComboBox1.Text = data_row11("unite1")
+
+                M2 = data_row11("unite1")
+                D2 = data_row11("unite2")
+                D3 = data_row11("unite3")
+
+                BPrev = data_row11("sub1")
+                BPrev2 = data_row11("sub2")
+
+                ' AND binds tighter than OR, so each mat11 value is paired with the unit filter.
+                ' Sorting by bdate then orderz DESC puts the newest entry first, with orderz
+                ' breaking ties within a day.
+                query3 = "select top 1 * from " & name2 & " where mat11 = 'i1' and unite = @unite or mat11 = 'i2' and unite = @unite or mat11 = 'i18' and unite = @unite order by bdate DESC,orderz DESC"
+                data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@unite", M1)
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
+                da3 = data_set3.Tables(0).Rows.Count - 1
+
+                If da3 >= 0 Then
+                    data_row3 = data_set3.Tables(0).Rows(da3)
+
+                    Prev = CDbl(data_row3("lpay"))
+
+                Else
+
+                    ' If no sale exists in the line's unit, the newest sale in any unit is used.
+                    ' The price stays 0 only when the item has no sale at all.
+                    query3 = "select top 1 * from " & name2 & " where mat11 = 'i1' or mat11 = 'i2' or mat11 = 'i18' order by bdate DESC,orderz DESC"
+                    data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                    data_set3 = New DataSet
+                    data_adapter3.Fill(data_set3)
+                    da3 = data_set3.Tables(0).Rows.Count - 1
+
+                    If da3 >= 0 Then
+                        data_row3 = data_set3.Tables(0).Rows(da3)
+
+                        Prev = CDbl(data_row3("lpay"))
+
+                    Else
+
+
+                        Prev = "0"
+
+                    End If
+
+
+                End If
+
+                Dim Z1 As String
+
+                Z1 = TextBox2.Text.Trim
+
+                ' With TextBox2 empty, the customer price is taken from the newest entry of any
+                ' kind. Otherwise it comes only from that account's entries in the line's unit,
+                ' with no fallback, so it stays 0 if that account has none.
+                If Z1 = "" Then
+                    query3 = "select top 1 * from " & name2 & " order by bdate DESC,orderz DESC"
+
+                    data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                    data_set3 = New DataSet
+                    data_adapter3.Fill(data_set3)
+                    da3 = data_set3.Tables(0).Rows.Count - 1
+
+                    If da3 >= 0 Then
+                        data_row3 = data_set3.Tables(0).Rows(da3)
+
+                        Prev4 = CDbl(data_row3("lpay"))
+
+                    Else
+
+                        Prev4 = "0"
+
+                    End If
+                Else
+
+                    query3 = "select top 1 * from " & name2 & " where acount = @acount and unite = @unite order by bdate DESC ,orderz DESC"
+
+                    data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                    data_adapter3.SelectCommand.Parameters.AddWithValue("@acount", Z1)
+                    data_adapter3.SelectCommand.Parameters.AddWithValue("@unite", M1)
+                    data_set3 = New DataSet
+                    data_adapter3.Fill(data_set3)
+                    da3 = data_set3.Tables(0).Rows.Count - 1
+
+                    If da3 >= 0 Then
+                        data_row3 = data_set3.Tables(0).Rows(da3)
+
+                        Prev4 = CDbl(data_row3("lpay"))
+
+                    Else
+
+                        Prev4 = "0"
+
+                    End If
+
+                End If
+
+                ' The purchase price and average cost come from the newest entry on or before the
+                ' invoice date. The unit filter is dropped only if nothing matches with it.
+                query3 = "select top 1 * from " & name2 & " where bdate <= @bdate and unite = @unite order by bdate DESC , orderz DESC"
+
+                data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@bdate", D1)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@unite", M1)
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
+                da3 = data_set3.Tables(0).Rows.Count - 1
+
+                If da3 >= 0 Then
+                    data_row3 = data_set3.Tables(0).Rows(da3)
+
+                    Prev2 = CDbl(data_row3("lsel"))
+
+                    Prev3 = CDbl(data_row3("mmed"))
+
+                Else
+
+                    query3 = "select top 1 * from " & name2 & " where bdate <= @bdate order by bdate DESC , orderz DESC"
+
+                    data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                    data_adapter3.SelectCommand.Parameters.AddWithValue("@bdate", D1)
+                    data_set3 = New DataSet
+                    data_adapter3.Fill(data_set3)
+                    da3 = data_set3.Tables(0).Rows.Count - 1
+
+                    If da3 >= 0 Then
+                        data_row3 = data_set3.Tables(0).Rows(da3)
+
+                        Prev2 = CDbl(data_row3("lsel"))
+
+                        Prev3 = CDbl(data_row3("mmed"))
+
+                    Else
+
+                        Prev2 = "0"
+                        Prev3 = "0"
+
+                    End If
+
+                End If
+
+
+
+                ' Stored prices are scaled to the line's unit. The first unit keeps them as they
+                ' are, the second multiplies by sub1 and the third by sub2. For example, lpay 2.5
+                ' on a line in unite2 with sub1 = 12 gives 30. A unit matching none of the three
+                ' leaves the prices unscaled.
+                If M2 = M1 Then
+
+                    Prev = Prev * 1
+                    Prev4 = Prev4 * 1
+
+                    Prev2 = Prev2 * 1
+                    Prev3 = Prev3 * 1
+
+
+                ElseIf D2 = M1 Then
+
+                    Prev = Prev * BPrev
+                    Prev4 = Prev4 * BPrev
+                    Prev2 = Prev2 * BPrev
+                    Prev3 = Prev3 * BPrev
+
+                ElseIf D3 = M1 Then
+
+                    Prev = Prev * BPrev2
+                    Prev4 = Prev4 * BPrev2
+                    Prev2 = Prev2 * BPrev2
+                    Prev3 = Prev3 * BPrev2
+
+
+                End If
+
+                ' When aml is "1", each price is divided by the value in TextBox1 and rounded
+                ' through the countn format.
+                If aml = "1" Then
+
+                    Prev = CDbl((Prev / TextBox1.Text.Trim).ToString(countn))
+                    Prev4 = CDbl((Prev4 / TextBox1.Text.Trim).ToString(countn))
+                    Prev2 = CDbl((Prev2 / TextBox1.Text.Trim).ToString(countn))
+                    Prev3 = CDbl((Prev3 / TextBox1.Text.Trim).ToString(countn))
+
+                End If
+
+                ToolStripMenuItem8.Text = "سعر آخر بيع عام : " & Prev
+                ToolStripMenuItem9.Text = "سعر آخر بيع للزبون : " & Prev4
+
+                ' Cost and purchase lines are filled and shown only when ucbs is "1".
+                ' Otherwise they are hidden and keep their old text.
+                If ucbs = "1" Then
+                    ToolStripMenuItem11.Text = "سعر آخر شراء : " & Prev2
+                    ToolStripMenuItem10.Text = "السعر الوسطي : " & Prev3
+
+                    ToolStripMenuItem10.Visible = True
+                    ToolStripMenuItem11.Visible = True
+                Else
+                    ToolStripMenuItem10.Visible = False
+                    ToolStripMenuItem11.Visible = False
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4402")
