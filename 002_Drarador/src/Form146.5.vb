@@ -4,9 +4,9 @@ Partial Public Class Form146
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills the lists of ComboBox4 (accounts, cchek 0 or 1), ComboBox3 (currencies), ComboBox2 and
-    ''' ComboBox1 (stores) and ComboBox19 (cost centres), as the invoice screens (Form130, Form148)
-    ''' fill theirs.
+    ''' Fills the lists of ComboBox4 (accounts, cchek 0 or 1), ComboBox3 (currencies), ComboBox1
+    ''' (stores), ComboBox2 (branches) and ComboBox19 (cost centres), as the invoice screens (Form130,
+    ''' Form148) fill theirs.
     ''' </summary>
     Public Sub lod_c4_3_2_19_1()
         Try
@@ -31,8 +31,18 @@ Partial Public Class Form146
             Dim da2 As New SqlDataAdapter("select * from stores1 order by sdef asc", CSUD)
             da2.Fill(ds)
             For Each r As DataRow In ds.Tables(0).Rows
-                ComboBox2.Items.Add(r("sname"))
                 ComboBox1.Items.Add(r("sname"))
+            Next
+            ' ComboBox2 holds the invoice's branch (bill40): the branches, as ToolStripCombo2 lists them.
+            ds = New DataSet
+            Dim da26 As New SqlDataAdapter("select * from drarador026 ", CSUD)
+            da26.Fill(ds)
+            For Each r As DataRow In ds.Tables(0).Rows
+                If close_lan = "1" Or close_lan = "3" Then
+                    ComboBox2.Items.Add(r("taa01"))
+                ElseIf close_lan = "2" Then
+                    ComboBox2.Items.Add(r("taa02"))
+                End If
             Next
             ComboBox19.Items.Clear()
             ds = New DataSet
