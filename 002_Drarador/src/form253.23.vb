@@ -14,10 +14,11 @@ Partial Public Class form253
             Try
                 idx = DataGridView1.CurrentRow.Index.ToString
                 i_kode = DataGridView1.Rows(idx).Cells("Column1").Value.ToString
-                M1 = DataGridView1.Rows(idx).Cells("Column4").Value.ToString
             Catch ex As Exception
                 Exit Sub
             End Try
+            ' A line typed by its code has no unit in form253; its price levels are still listed.
+            M1 = Convert.ToString(DataGridView1.Rows(idx).Cells("Column4").Value)
             ' The date is passed as a yyyy/MM/dd string, and the purchase queries below compare
             ' bdate against it.
             D1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
