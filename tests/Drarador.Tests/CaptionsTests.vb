@@ -68,12 +68,12 @@ Public Class CaptionsTests
     End Sub
 
     ' Labels that stand beside an input box with nothing in the code to name it: the box saves a column that only the
-    ' options load and save (Form10 TextBox20 bas783, TextBox22 bas789) or that no other screen names (Form209 TextBox7,
-    ' TextBox9, TextBox12, DomainUpDown2: taa23, taa25, taa17, taa05; Form256 TextBox1, TextBox4: taa03, taa06; Form117
+    ' options load and save (Form10 TextBox22 bas789) or that no other screen names (Form209 TextBox7,
+    ' TextBox9, TextBox12, DomainUpDown2: taa23, taa25, taa17, taa05; Form256 TextBox4: taa06; Form117
     ' the transaction's details TextBox1-TextBox7, TextBox11, ComboBox5-ComboBox8: taa04-taa15, taa20; Form213 TextBox4,
     ' TextBox6: taa09, taa07; Form146 the two dates, TextBox3, TextBox4), a box no code reads (Form256 TextBox7,
-    ' TextBox9), the box has its label on its other side (Form209 Label5, Label27, Form256 Label28,
-    ' Form117 Label16, Label18, Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
+    ' TextBox9), the box has its label on its other side (Form209 Label27, Form256 Label28,
+    ' Form146 Label2), or the code writes a value in it (Form209 Label15, Form256 Label7,
     ' Label27, Form117 Label29, Label31, Label35, Form213 Label29, Label35, Label52, Label56, Label62, Form165 Label30,
     ' Form146 Label24, Label38, Label216). Form89: its other boxes save drarador004 columns that no other code reads
     ' (taa26-taa30, taa37-taa77; taa77 is only numbered from 1001). Form87: its boxes save cc1 columns that no code names; the sibling
@@ -81,12 +81,12 @@ Public Class CaptionsTests
     ' other fields; the save names nothing when it turns Label3, Label4, Label5 red for an empty ComboBox3, ComboBox4,
     ' TextBox1.
     Private Shared ReadOnly UnknownCaptions As String() = {
-        "Form10.Label32", "Form10.Label36", "Form209.Label5", "Form209.Label8", "Form209.Label9",
-        "Form209.Label12", "Form209.Label15", "Form209.Label19", "Form209.Label27", "Form256.Label1",
+        "Form10.Label36", "Form209.Label8", "Form209.Label9",
+        "Form209.Label15", "Form209.Label27",
         "Form256.Label6", "Form256.Label7", "Form256.Label23", "Form256.Label27", "Form256.Label28",
-        "Form256.Label29", "Form256.Label30", "Form117.Label4", "Form117.Label5", "Form117.Label6", "Form117.Label7",
+        "Form256.Label29", "Form256.Label30", "Form117.Label4", "Form117.Label6", "Form117.Label7",
         "Form117.Label8", "Form117.Label9", "Form117.Label11", "Form117.Label12", "Form117.Label13",
-        "Form117.Label14", "Form117.Label15", "Form117.Label16", "Form117.Label18", "Form117.Label29",
+        "Form117.Label29",
         "Form117.Label31", "Form117.Label35", "Form213.Label22", "Form213.Label24", "Form213.Label29",
         "Form213.Label35", "Form213.Label52", "Form213.Label56", "Form213.Label62", "Form165.Label30",
         "Form146.Label2", "Form146.Label4", "Form146.Label15", "Form146.Label16", "Form146.Label24",
