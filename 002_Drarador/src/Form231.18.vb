@@ -1301,7 +1301,7 @@ Partial Public Class Form231
         v("trem40") = CStr(Val(TextBox34.Text)) : v("trem56") = CStr(Val(TextBox33.Text))
         v("unite2") = ComboBox3.Text.Trim : v("unite3") = ComboBox4.Text.Trim
         v("sub1") = CStr(Val(TextBox14.Text)) : v("sub2") = CStr(Val(TextBox15.Text))
-        v("ulimit") = TextBox12.Text.Trim : v("llimit") = TextBox13.Text.Trim
+        v("ulimit") = CStr(Val(TextBox12.Text)) : v("llimit") = CStr(Val(TextBox13.Text))
         v("trem10") = TextBox21.Text.Trim : v("trem11") = TextBox17.Text.Trim
         v("mod") = TextBox47.Text.Trim : v("size") = TextBox48.Text.Trim : v("color") = TextBox49.Text.Trim
         v("from_in") = TextBox50.Text.Trim : v("trem24") = TextBox66.Text.Trim : v("shr") = TextBox51.Text.Trim : v("note") = TextBox52.Text.Trim

@@ -197,6 +197,30 @@ Public Class SalesFaultsTests
         End Try
     End Sub
 
+    ' An item saved from the items directory's (Form62) item page as it opens, without New (its limit boxes empty),
+    ' then sold in a sales invoice (Form263) with the stock check on (bas417 "0"): the save shows no conversion message.
+    <Fact>
+    Public Sub AnItemSavedWithEmptyLimitsIsSoldWithoutAConversionMessage()
+        If Rows("select * from treetable1 where mnumber = 'L47'").Count = 0 Then
+            Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202"))
+            Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+            Application.DoEvents()
+            Ctl(Of RadioButton)(card, "RadioButton1").Checked = True
+            Ctl(Of TextBox)(card, "TextBox19").Text = "L47" : Ctl(Of TextBox)(card, "TextBox18").Text = "مسطرة ل47"
+            Ctl(Of TextBox)(card, "TextBox6").Text = "5"
+            Ctl(Of CheckBox)(card, "CheckBox7").Checked = True
+            Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+            Tool(card, "ToolStripButton7").PerformClick()
+            card.Close()
+        End If
+        Dim inv = Invoice("0")
+        Line(inv, "L47", "1")
+        bas417 = "0"
+        Tool(inv, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        Assert.False(boxes.Texts.Any(Function(t) t.Contains("'Decimal'")), String.Join(" // ", boxes.Texts))
+    End Sub
+
     ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it).
     Private Function Invoice(vat As String) As Form
         bas750 = "0" : bas653 = vat : bas785 = "0"
