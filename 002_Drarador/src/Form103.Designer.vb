@@ -624,7 +624,7 @@ Partial Class Form103
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 2
-        Me.RadioButton3.Text = "نقدي"
+        Me.RadioButton3.Text = "خصم بالضرب"
         '
         'TextBox18
         '
@@ -668,7 +668,7 @@ Partial Class Form103
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 8
-        Me.RadioButton1.Text = "آجل"
+        Me.RadioButton1.Text = "خصم بالقيمة"
         '
         'RadioButton4
         '
@@ -676,7 +676,7 @@ Partial Class Form103
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 9
-        Me.RadioButton4.Text = "بطاقة"
+        Me.RadioButton4.Text = "خصم بالتقسيم"
         '
         'ComboBox10
         '

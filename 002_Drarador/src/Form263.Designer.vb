@@ -1387,7 +1387,7 @@ Partial Class Form263
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 49
-        Me.RadioButton3.Text = "نقدي"
+        Me.RadioButton3.Text = "خصم بالضرب"
         '
         'RadioButton4
         '
@@ -1395,7 +1395,7 @@ Partial Class Form263
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 50
-        Me.RadioButton4.Text = "بطاقة"
+        Me.RadioButton4.Text = "خصم بالتقسيم"
         '
         'TextBox18
         '
@@ -3680,7 +3680,7 @@ Partial Class Form263
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 223
-        Me.RadioButton1.Text = "آجل"
+        Me.RadioButton1.Text = "خصم بالقيمة"
         '
         'Label35
         '

@@ -653,7 +653,7 @@ Partial Class form253
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 8
-        Me.RadioButton1.Text = "آجل"
+        Me.RadioButton1.Text = "خصم بالقيمة"
         '
         'Label25
         '
@@ -2873,7 +2873,7 @@ Partial Class form253
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton3.TabIndex = 195
-        Me.RadioButton3.Text = "نقدي"
+        Me.RadioButton3.Text = "خصم بالضرب"
         '
         'RadioButton4
         '
@@ -2881,7 +2881,7 @@ Partial Class form253
         Me.RadioButton4.Name = "RadioButton4"
         Me.RadioButton4.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton4.TabIndex = 196
-        Me.RadioButton4.Text = "بطاقة"
+        Me.RadioButton4.Text = "خصم بالتقسيم"
         '
         'TextBox18
         '
