@@ -118,6 +118,20 @@ Public Class ProgramFixture
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Saves a sales invoice (Form263) whose items have no stock, as a company that sells a quantity run out
+    ''' does (Form72's CheckBox51, bas417 "1"): ToolStripButton2, then the stock panel's confirmation Button8.</summary>
+    Public Shared Sub SaveSaleWithoutStock(invoice As Form)
+        Dim was = bas417
+        bas417 = "1"
+        Try
+            AllControls(invoice).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).Single(Function(i) i.Name = "ToolStripButton2").PerformClick()
+            Application.DoEvents()
+            If invoice.Controls.Find("GroupBox22", True).Single().Visible Then Click(invoice, "Button8")
+        Finally
+            bas417 = was
+        End Try
+    End Sub
+
     ''' <summary>The menu item of that name in the form's menu bars, with the menus above it (the first is on the bar).</summary>
     Public Shared Function MenuPath(f As Form, name As String) As List(Of ToolStripItem)
         For Each strip As MenuStrip In AllControls(f).OfType(Of MenuStrip)()

@@ -95,7 +95,7 @@ Public Class ReportFaultsTests
                             box.Text = p(1)
                             Raise(box, "OnLeave", EventArgs.Empty)
                         Next
-                        Tool(invoice, "ToolStripButton2").PerformClick()
+                        ProgramFixture.SaveSaleWithoutStock(invoice)
                         invoice.Close()
                         Dim r = Opened("Form33", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0703"))
                         Dim account = Ctl(Of TextBox)(r, "TextBox1")
@@ -176,7 +176,7 @@ Public Class ReportFaultsTests
                         Dim grid = Ctl(Of DataGridView)(invoice, "DataGridView1")
                         Edit(grid, 0, "Column1", "R37")
                         Edit(grid, 0, "Column3", "3")
-                        Tool(invoice, "ToolStripButton2").PerformClick()
+                        ProgramFixture.SaveSaleWithoutStock(invoice)
                         invoice.Close()
                         Dim voucher = Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301"))
                         Dim lines = Ctl(Of DataGridView)(voucher, "DataGridView1")

@@ -235,7 +235,7 @@ Public Class ReportJobsTests
                         Ctl(Of ComboBox)(invoice, "ComboBox1").SelectedItem = "نقدي"
                         Edit(invoice, "Column1", "R28")
                         Edit(invoice, "Column3", "3")
-                        Tool(invoice, "ToolStripButton2").PerformClick()
+                        ProgramFixture.SaveSaleWithoutStock(invoice)
                     End Sub)
         Return f
     End Function

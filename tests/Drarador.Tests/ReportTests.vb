@@ -53,7 +53,7 @@ Public Class ReportTests
             Try
                 Edit(invoice, "Column1", "P1")
                 Edit(invoice, "Column3", "2")
-                Tool(invoice, "ToolStripButton2").PerformClick()
+                ProgramFixture.SaveSaleWithoutStock(invoice)
                 ' The number the line was saved under: other tests' invoices in the shared company may come first.
                 Dim saved As New DataTable
                 Call New SqlClient.SqlDataAdapter("select bnumber from bill2 where material = 'Pen  -P1' order by serial desc", CSUD).Fill(saved)
