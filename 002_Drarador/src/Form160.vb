@@ -77,27 +77,9 @@ Public Class Form160
             End If
 
             If mhm1 = "عقد عقاري" Then
-                ' The contract opens in the screen of its kind, as Form108 chooses by taa88: Form110
-                ' for a lease ("0"), Form144 for a rent contract ("1"). The contract number reaches
-                ' the new form through i_contract, which is set before the form is shown.
-                strSQL5 = "select * from drarador012 where taa01 = @taa01 and taa28 = 'رأس' order by taa01"
-                data_adapter5 = New SqlClient.SqlDataAdapter(strSQL5, CSUD)
-                data_adapter5.SelectCommand.Parameters.AddWithValue("@taa01", mhm2 & "")
-                data_set5 = New DataSet
-                data_adapter5.Fill(data_set5)
-                kk5 = data_set5.Tables(0).Rows.Count - 1
-                If kk5 >= 0 Then
-                    data_row5 = data_set5.Tables(0).Rows(kk5)
-                    If data_row5("taa88") = "0" Then
-                        Dim fff1 As New Form110
-                        i_contract = mhm2
-                        fff1.Show()
-                    ElseIf data_row5("taa88") = "1" Then
-                        Dim fff1 As New Form144
-                        i_contract = mhm2
-                        fff1.Show()
-                    End If
-                End If
+                ' The contract opens in the screen of its kind (Form110 or Form144), which gets the
+                ' number through i_contract.
+                open_contract(mhm2)
                 Exit Sub
             End If
             If mhm1 = "سند قبض" Then

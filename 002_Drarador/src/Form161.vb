@@ -374,24 +374,7 @@ Public Class Form161
             ' by taa88: Form110 for a lease ("0"), Form144 for a rent contract ("1"). The screen
             ' gets the number through i_contract. Any failure to read the cell returns silently.
             If Val(jjj) > 1 Then
-                strSQL5 = "select * from drarador012 where taa01 = @taa01 and taa28 = 'رأس' order by taa01"
-                data_adapter5 = New SqlDataAdapter(strSQL5, CSUD)
-                data_adapter5.SelectCommand.Parameters.AddWithValue("@taa01", jjj & "")
-                data_set5 = New DataSet
-                data_adapter5.Fill(data_set5)
-                kk5 = data_set5.Tables(0).Rows.Count - 1
-                If kk5 >= 0 Then
-                    data_row5 = data_set5.Tables(0).Rows(kk5)
-                    If data_row5("taa88") = "0" Then
-                        Dim f1 As New Form110
-                        i_contract = jjj
-                        f1.Show()
-                    ElseIf data_row5("taa88") = "1" Then
-                        Dim f1 As New Form144
-                        i_contract = jjj
-                        f1.Show()
-                    End If
-                End If
+                open_contract(jjj)
             End If
         Catch ex As Exception
         End Try

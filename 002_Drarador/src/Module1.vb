@@ -2247,4 +2247,27 @@ Module Module1
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2135")
         End Try
     End Sub
+    ''' <summary>
+    ''' Opens contract t1 in the screen of its kind, as Form108 chooses by taa88: Form110 for a lease
+    ''' ("0"), Form144 for a rent contract ("1"), nothing otherwise. The screen gets the number
+    ''' through i_contract. Used by Form160 and Form161.
+    ''' </summary>
+    Public Sub open_contract(ByVal t1 As String)
+        Dim ds As New DataSet
+        Dim da As New SqlClient.SqlDataAdapter("select * from drarador012 where taa01 = @taa01 and taa28 = 'رأس' order by taa01", CSUD)
+        da.SelectCommand.Parameters.AddWithValue("@taa01", t1 & "")
+        da.Fill(ds)
+        Dim kk As Integer = ds.Tables(0).Rows.Count - 1
+        If kk >= 0 Then
+            If ds.Tables(0).Rows(kk)("taa88") = "0" Then
+                Dim f1 As New Form110
+                i_contract = t1
+                f1.Show()
+            ElseIf ds.Tables(0).Rows(kk)("taa88") = "1" Then
+                Dim f1 As New Form144
+                i_contract = t1
+                f1.Show()
+            End If
+        End If
+    End Sub
 End Module
