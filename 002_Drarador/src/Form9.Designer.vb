@@ -1008,7 +1008,7 @@ Partial Class Form9
         '
         Me.Label94.Location = New System.Drawing.Point(824, 86)
         Me.Label94.Name = "Label94"
-        Me.Label94.Size = New System.Drawing.Size(120, 20)
+        Me.Label94.Size = New System.Drawing.Size(160, 20)
         Me.Label94.TabIndex = 92
         Me.Label94.Text = "هذا السند محذوف أو غير موجود"
         '

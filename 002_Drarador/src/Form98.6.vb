@@ -49,8 +49,11 @@ Partial Public Class Form98
 
     ''' <summary>
     ''' GroupBox6 (frame Label41), shown by Label11: Label38 stores the changes. As Label55 does for
-    ''' a delete, an unbalanced entry shows GroupBox8 and nothing is touched; otherwise the stored
-    ''' opening rows are removed and Label34 writes the grid again.
+    ''' a delete, an unbalanced entry shows GroupBox8 and nothing is touched, as does one whose
+    ''' differences (Label8, Label9) Label34 would stop at; otherwise the stored opening rows are
+    ''' removed and Label34 writes the grid again. An amount cell left empty (bon5 / bon6, which Form20
+    ''' does not write) is set to 0 first, as the grid sets a cell it passes, so that Label34 can write
+    ''' every row it removed.
     ''' </summary>
     Private Sub Label38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label38.Click
         Try
@@ -63,12 +66,16 @@ Partial Public Class Form98
                 c = c + Val(DataGrid1.Item(i, 0).ToString)
                 d = d + Val(DataGrid1.Item(i, 1).ToString)
             Next i
-            If c <> d Or (c = 0 And d = 0) Then
+            If c <> d Or (c = 0 And d = 0) Or Label9.Text <> 0 Or Label8.Text <> 0 Then
                 GroupBox8.Visible = True
                 GroupBox8.BringToFront()
                 Button2.Select()
                 Exit Sub
             End If
+            For i = 0 To lin
+                If DataGrid1.Item(i, 0).ToString.Trim = "" Then DataGrid1.Item(i, 0) = 0
+                If DataGrid1.Item(i, 1).ToString.Trim = "" Then DataGrid1.Item(i, 1) = 0
+            Next i
             Dim hh As String
             For k As Integer = 0 To ListBox4.Items.Count - 1
                 hh = Modify_table(ListBox4.Items.Item(k))
@@ -86,11 +93,15 @@ Partial Public Class Form98
     End Sub
 
     ''' <summary>
-    ''' Leaves the changes unstored: closes GroupBox6 and loads the stored entry again.
+    ''' Leaves the changes unstored: closes GroupBox6 and loads the stored entry again. The load leaves
+    ''' the bindings of ComboBox5 and TextBox6 in place when it stops early (mony empty), and adds
+    ''' them without clearing them first, so they are cleared here.
     ''' </summary>
     Private Sub Label39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label39.Click
         Label41_MouseMove(sender, Nothing)
         GroupBox6.Visible = False
+        ComboBox5.DataBindings.Clear()
+        TextBox6.DataBindings.Clear()
         Form98_Load(sender, e)
     End Sub
 

@@ -329,16 +329,16 @@ Partial Class Form98
         '
         'GroupBox10
         '
-        Me.GroupBox10.Location = New System.Drawing.Point(514, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(774, 146)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(394, 82)
+        Me.GroupBox10.Size = New System.Drawing.Size(208, 88)
         Me.GroupBox10.TabIndex = 17
         Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(8, 46)
+        Me.Button19.Location = New System.Drawing.Point(8, 54)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 18
@@ -413,9 +413,9 @@ Partial Class Form98
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(8, 20)
+        Me.Label75.Location = New System.Drawing.Point(114, 58)
         Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(120, 20)
+        Me.Label75.Size = New System.Drawing.Size(88, 20)
         Me.Label75.TabIndex = 25
         Me.Label75.Text = "خيارات الفواتير"
         '
@@ -1021,11 +1021,11 @@ Partial Class Form98
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(134, 20)
+        Me.Label76.Location = New System.Drawing.Point(8, 16)
         Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(120, 20)
+        Me.Label76.Size = New System.Drawing.Size(192, 34)
         Me.Label76.TabIndex = 94
-        Me.Label76.Text = ""
+        Me.Label76.Text = "الرجاء تعريف حساب رأس مال افتراضي للفاتورة"
         '
         'Label15
         '

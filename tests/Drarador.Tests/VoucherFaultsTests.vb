@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 
 ' Issue 35: accounts and vouchers faults (receipt lines, instalment receipt's new row, opening entry's date,
 ' the service transaction's client debit, instalment card on a full account name). Issue 44: the chart of accounts'
-' account kinds, the payment voucher's number, the receipt saved with no lines.
+' account kinds, the payment voucher's number, the receipt saved with no lines. Issue 50: the opening entry with
+' currencies (Form98) saved over an entry of Form20, and its store-edits box cancelled.
 <Collection("program")>
 Public Class VoucherFaultsTests
     Private ReadOnly program As ProgramFixture
@@ -95,6 +96,57 @@ Public Class VoucherFaultsTests
                         End Sub)
         Finally
             aml = was
+        End Try
+    End Sub
+
+    ' Vouchers > opening entry (Form98, currencies on) over an entry Form20 saved (no bon5 / bon6): amounts typed on
+    ' two lines, the others left empty as loaded, and the edits stored keep the entry's lines, with no message.
+    <Fact>
+    Public Sub AnOpeningEntryOfForm20StoredInForm98KeepsItsLines()
+        Dim f = Company()
+        FormTwentyEntry(f)
+        Dim was = aml
+        aml = 1
+        Try
+            WithScreens(Sub(boxes)
+                            Dim shown = boxes.Texts.Count, lines = Rows("select * from bond1 where bon4 = 'k2'").Count
+                            Dim v = CType(Opened("Form98", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0302")), Form98)
+                            v.DataGrid1.Focus()
+                            Application.DoEvents()
+                            Edit(v.DataGrid1, 0, 0, "300")
+                            Edit(v.DataGrid1, 1, 1, "300")
+                            v.DataGrid1.CurrentCell = New DataGridCell(1, 2)
+                            Application.DoEvents()
+                            Click(v.Label11)
+                            v.Button5.PerformClick()
+                            Assert.True(boxes.Texts.Count = shown AndAlso Rows("select * from bond1 where bon4 = 'k2' and bon5 <> ''").Count = lines,
+                                        String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            aml = was
+        End Try
+    End Sub
+
+    ' Vouchers > opening entry (Form98) on a company with no capital account (mony) chosen: "إلغاء" in the store-edits
+    ' box loads the entry again with no message.
+    <Fact>
+    Public Sub CancelInTheOpeningEntrysStoreBoxGivesNoMessage()
+        Dim f = Company()
+        FormTwentyEntry(f)
+        Dim was = aml, capital = mony
+        aml = 1
+        mony = ""
+        Try
+            WithScreens(Sub(boxes)
+                            Dim shown = boxes.Texts.Count
+                            Dim v = CType(Opened("Form98", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0302")), Form98)
+                            Click(v.Label11)
+                            v.Button7.PerformClick()
+                            Assert.True(boxes.Texts.Count = shown, String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            aml = was
+            mony = capital
         End Try
     End Sub
 
@@ -260,6 +312,29 @@ Public Class VoucherFaultsTests
                         t.ComboBox4.Text = b : t.TextBox15.Text = "30"
                         t.ToolStripButton2.PerformClick()
                     End Sub)
+    End Sub
+
+    ' The opening entry as the opening entry voucher without currencies (Form20) stores it: amounts in debt / credit,
+    ' none in bon5 / bon6. Lines of 300 on its first two accounts are typed when there is no entry; Label11, Label38.
+    Private Sub FormTwentyEntry(f As Form1)
+        Dim was = aml
+        aml = 0
+        Try
+            WithScreens(Sub(boxes)
+                            Dim o = CType(Opened("Form20", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0302")), Form20)
+                            If Rows("select * from bond1 where bon4 = 'k2'").Count = 0 Then
+                                Raise(o.DataGrid1, "OnEnter")
+                                Edit(o.DataGrid1, 0, 0, "300")
+                                Edit(o.DataGrid1, 1, 1, "300")
+                                o.DataGrid1.CurrentCell = New DataGridCell(1, 3)
+                                Application.DoEvents()
+                            End If
+                            Click(o.Label11)
+                            Click(o.Label38)
+                        End Sub)
+        Finally
+            aml = was
+        End Try
     End Sub
 
     ' The accounts 3501..3507 (3506 a cash box) added in the accounts tree (Form113), and the receipt and payment
