@@ -905,8 +905,6 @@ Partial Public Class Form263
 
                     tq11 = tq11 + tq
                 End If
-                ' These cost rows use new_number and orderz, not now_number_bill and old_orderz as
-                ' every other posting here does.
                 If Delivery_inv = "أمر تسليم" Then
                     If math = "1" Or math = 4 Or math = 6 Then
 
@@ -922,7 +920,7 @@ Partial Public Class Form263
 
                         ' The cost is Column3 times mmed4, converted by the same ComboBox3/bas42
                         ' rule as at 746.
-                        Insert_record1(m_count4, tq, "0", name25, name3, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, "0", tq1, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(m_count4, tq, "0", name25, name3, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, "0", tq1, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
 
                     End If
                 End If

@@ -178,6 +178,23 @@ Public Class SalesFaultsTests
         Assert.True(delivered().Count = 0, String.Join(" // ", boxes.Texts))
     End Sub
 
+    ' Issue 49: a delivery-order sales invoice (Form263) brought back and edited keeps its goods-delivery rows (bas249)
+    ' under its own number.
+    <Fact>
+    Public Sub AnEditedDeliveryOrderKeepsItsGoodsDeliveryRowsUnderItsNumber()
+        bas249 = Acc("4301")
+        Dim inv = Invoice("0")
+        Ctl(Of ComboBox)(inv, "ComboBox14").Text = "أمر تسليم"
+        Ctl(Of TextBox)(inv, "TextBox12").Text = "0933111222"
+        Line(inv, "B34S", "1")
+        Dim number = Save(inv)
+        BringBack(inv, number)
+        Line(inv, "B34S", "2", 0)
+        Save(inv)
+        Dim delivered = Rows("select * from " & Modify_table(Modify_table(Modify_table(bas249)))).Where(Function(r) Val(r("bnumber")) = number).ToList()
+        Assert.True(delivered.Count > 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
     ' The point of sale (Form67) with its default branch stored by its English name, as the invoice options offer it
     ' under the English interface: the branch boxes are filled and saving a bill does not close the screen.
     <Fact>
