@@ -146,6 +146,42 @@ Public Class StockFaultsTests
         Assert.Equal(5.0, Val(CStr(Moves(eraser).Single(Function(r) CStr(r("bkind")) = "أول مدة")("a_in"))))
     End Sub
 
+    ' Issue 49: an item typed on the item page of the items directory as it opens (Form62, and Form231 the same) and
+    ' saved without New is a trading item (mchek 1) in the units and factor New gives it (قطعة from Units definition, 1),
+    ' and the directory's item tree loads again with no message.
+    <Fact>
+    Public Sub AnItemSavedWithoutNewIsATradingItemInItsUnit()
+        Dim f = Company()
+        Dim acc = Account(f, "4901", "بضاعة ب49")
+        WithScreens(Sub()
+                        Dim c = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        Dim u = CType(Opened("Form194", Sub() c.ToolStripMenuItem7.PerformClick()), Form194)
+                        If Rows("select * from unites where uname = 'قطعة'").Count = 0 Then
+                            u.ToolStripButton1.PerformClick()
+                            u.TextBox1.Text = "قطعة" : u.TextBox2.Text = "Piece"
+                            u.ToolStripButton2.PerformClick()
+                        End If
+                    End Sub)
+        WithScreens(Sub()
+                        Dim c = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        c.TabControl1.SelectedTab = c.TabPage3
+                        Application.DoEvents()
+                        c.TextBox19.Text = "I49A" : c.TextBox18.Text = "قلم ب49" : c.ComboBox7.Text = acc
+                        c.ToolStripButton7.PerformClick()
+                        Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                        d.TabControl1.SelectedTab = d.TabPage3
+                        Application.DoEvents()
+                        d.TextBox19.Text = "I49B" : d.TextBox18.Text = "دفتر ب49" : d.ComboBox7.Text = acc
+                        d.ToolStripButton2.PerformClick()
+                    End Sub)
+        Dim saved = Rows("select * from treetable1 where mnumber = 'I49A' or mnumber = 'I49B' order by mnumber")
+        Assert.Equal({"I49A 1 قطعة قطعة 1", "I49B 1 قطعة قطعة 1"}, saved.Select(Function(r) r("mnumber") & " " & r("mchek") & " " & r("unite1") & " " & r("trem8") & " " & r("trem27")))
+        WithScreens(Sub(boxes)
+                        Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
+                        Assert.Empty(boxes.Texts)
+                    End Sub)
+    End Sub
+
     ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
     ' box 4202 when cash, on the payment kind given (Nothing: the one the invoice starts on); its full name.
     Private Function Bought(f As Form1, code As String, name As String, qty As Integer, kind As String) As String
