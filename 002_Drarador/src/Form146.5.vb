@@ -33,16 +33,13 @@ Partial Public Class Form146
             For Each r As DataRow In ds.Tables(0).Rows
                 ComboBox1.Items.Add(r("sname"))
             Next
-            ' ComboBox2 holds the invoice's branch (bill40): the branches, as ToolStripCombo2 lists them.
+            ' ComboBox2 holds the invoice's branch (bill40): the branches' names as the invoices store
+            ' them (taa01, as Form263 lists its ToolStripComboBox2), in either interface.
             ds = New DataSet
             Dim da26 As New SqlDataAdapter("select * from drarador026 ", CSUD)
             da26.Fill(ds)
             For Each r As DataRow In ds.Tables(0).Rows
-                If close_lan = "1" Or close_lan = "3" Then
-                    ComboBox2.Items.Add(r("taa01"))
-                ElseIf close_lan = "2" Then
-                    ComboBox2.Items.Add(r("taa02"))
-                End If
+                ComboBox2.Items.Add(r("taa01"))
             Next
             ComboBox19.Items.Clear()
             ds = New DataSet
