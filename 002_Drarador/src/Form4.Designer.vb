@@ -88,7 +88,7 @@
         Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.ToolStripButton6, Me.ToolStripButton7, Me.ToolStripTextBox1, Me.ToolStripButton8, Me.ToolStripButton9, Me.ToolStripLabel2, Me.ToolStripLabel3, Me.ToolStripLabel5, Me.ToolStripLabel4})
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip2.Name = "ToolStrip2"
-        Me.ToolStrip2.Size = New System.Drawing.Size(990, 25)
+        Me.ToolStrip2.Size = New System.Drawing.Size(776, 25)
         Me.ToolStrip2.TabIndex = 0
         '
         'ToolStripLabel1
@@ -146,7 +146,7 @@
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripButton4, Me.ToolStripButton3, Me.ToolStripButton5})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(990, 25)
+        Me.ToolStrip1.Size = New System.Drawing.Size(776, 25)
         Me.ToolStrip1.TabIndex = 1
         '
         'ToolStripButton1
@@ -176,54 +176,54 @@
         '
         'DomainUpDown1
         '
-        Me.DomainUpDown1.Location = New System.Drawing.Point(8, 58)
+        Me.DomainUpDown1.Location = New System.Drawing.Point(616, 58)
         Me.DomainUpDown1.Name = "DomainUpDown1"
-        Me.DomainUpDown1.Size = New System.Drawing.Size(120, 20)
+        Me.DomainUpDown1.Size = New System.Drawing.Size(140, 20)
         Me.DomainUpDown1.TabIndex = 2
         '
         'Label207
         '
-        Me.Label207.Location = New System.Drawing.Point(134, 58)
+        Me.Label207.Location = New System.Drawing.Point(260, 58)
         Me.Label207.Name = "Label207"
-        Me.Label207.Size = New System.Drawing.Size(120, 20)
+        Me.Label207.Size = New System.Drawing.Size(100, 20)
         Me.Label207.TabIndex = 3
         Me.Label207.Text = ""
         '
         'ComboBox19
         '
-        Me.ComboBox19.Location = New System.Drawing.Point(260, 58)
+        Me.ComboBox19.Location = New System.Drawing.Point(364, 58)
         Me.ComboBox19.Name = "ComboBox19"
-        Me.ComboBox19.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox19.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox19.TabIndex = 4
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(416, 58)
+        Me.Label4.Location = New System.Drawing.Point(512, 58)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(120, 20)
+        Me.Label4.Size = New System.Drawing.Size(100, 20)
         Me.Label4.TabIndex = 5
         Me.Label4.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(542, 58)
+        Me.Label9.Location = New System.Drawing.Point(8, 58)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(120, 20)
+        Me.Label9.Size = New System.Drawing.Size(100, 20)
         Me.Label9.TabIndex = 6
         Me.Label9.Text = "اسم المادة"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(668, 58)
+        Me.TextBox1.Location = New System.Drawing.Point(112, 58)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox1.Size = New System.Drawing.Size(140, 20)
         Me.TextBox1.TabIndex = 7
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(824, 58)
+        Me.Label2.Location = New System.Drawing.Point(512, 85)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(120, 20)
+        Me.Label2.Size = New System.Drawing.Size(100, 20)
         Me.Label2.TabIndex = 8
         Me.Label2.Text = ""
         '
@@ -231,60 +231,60 @@
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(8, 85)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(616, 85)
         Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(150, 20)
+        Me.DateTimePicker1.Size = New System.Drawing.Size(140, 20)
         Me.DateTimePicker1.TabIndex = 9
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(164, 85)
+        Me.Label8.Location = New System.Drawing.Point(8, 85)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(120, 20)
+        Me.Label8.Size = New System.Drawing.Size(100, 20)
         Me.Label8.TabIndex = 10
-        Me.Label8.Text = ""
+        Me.Label8.Text = "مستودع الاخراج"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(290, 85)
+        Me.ComboBox1.Location = New System.Drawing.Point(112, 85)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox1.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox1.TabIndex = 11
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(446, 85)
+        Me.Label1.Location = New System.Drawing.Point(260, 85)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(120, 20)
+        Me.Label1.Size = New System.Drawing.Size(100, 20)
         Me.Label1.TabIndex = 12
-        Me.Label1.Text = ""
+        Me.Label1.Text = "مستودع الادخال"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(572, 85)
+        Me.ComboBox2.Location = New System.Drawing.Point(364, 85)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox2.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox2.TabIndex = 13
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(728, 85)
+        Me.Label6.Location = New System.Drawing.Point(8, 112)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(120, 20)
+        Me.Label6.Size = New System.Drawing.Size(100, 20)
         Me.Label6.TabIndex = 14
-        Me.Label6.Text = ""
+        Me.Label6.Text = "حساب إخراج المواد"
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(854, 85)
+        Me.Label55.Location = New System.Drawing.Point(260, 112)
         Me.Label55.Name = "Label55"
-        Me.Label55.Size = New System.Drawing.Size(120, 20)
+        Me.Label55.Size = New System.Drawing.Size(100, 20)
         Me.Label55.TabIndex = 15
-        Me.Label55.Text = ""
+        Me.Label55.Text = "حساب تكليف المواد"
         '
         'ListBox11
         '
-        Me.ListBox11.Location = New System.Drawing.Point(668, 78)
+        Me.ListBox11.Location = New System.Drawing.Point(112, 78)
         Me.ListBox11.Name = "ListBox11"
         Me.ListBox11.Size = New System.Drawing.Size(250, 120)
         Me.ListBox11.TabIndex = 16
@@ -292,22 +292,22 @@
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(8, 112)
+        Me.Label5.Location = New System.Drawing.Point(8, 139)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(120, 20)
+        Me.Label5.Size = New System.Drawing.Size(100, 20)
         Me.Label5.TabIndex = 17
-        Me.Label5.Text = ""
+        Me.Label5.Text = "البيان"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(134, 112)
+        Me.TextBox3.Location = New System.Drawing.Point(112, 139)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(140, 20)
         Me.TextBox3.TabIndex = 18
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(290, 112)
+        Me.Label17.Location = New System.Drawing.Point(8, 166)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 19
@@ -315,7 +315,7 @@
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(416, 112)
+        Me.Label16.Location = New System.Drawing.Point(134, 166)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 20)
         Me.Label16.TabIndex = 20
@@ -323,7 +323,7 @@
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(542, 112)
+        Me.Label12.Location = New System.Drawing.Point(260, 166)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 20)
         Me.Label12.TabIndex = 21
@@ -331,7 +331,7 @@
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(668, 112)
+        Me.Label14.Location = New System.Drawing.Point(386, 166)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 20)
         Me.Label14.TabIndex = 22
@@ -339,7 +339,7 @@
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(794, 112)
+        Me.Label15.Location = New System.Drawing.Point(512, 166)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 20)
         Me.Label15.TabIndex = 23
@@ -347,7 +347,7 @@
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(8, 138)
+        Me.Label10.Location = New System.Drawing.Point(638, 166)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 20)
         Me.Label10.TabIndex = 24
@@ -355,7 +355,7 @@
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(134, 138)
+        Me.Label11.Location = New System.Drawing.Point(8, 190)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 20)
         Me.Label11.TabIndex = 25
@@ -363,7 +363,7 @@
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(260, 138)
+        Me.Label7.Location = New System.Drawing.Point(134, 190)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(120, 20)
         Me.Label7.TabIndex = 26
@@ -371,7 +371,7 @@
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(386, 138)
+        Me.Label22.Location = New System.Drawing.Point(260, 190)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(120, 20)
         Me.Label22.TabIndex = 27
@@ -379,7 +379,7 @@
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(512, 138)
+        Me.Label45.Location = New System.Drawing.Point(386, 190)
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(120, 20)
         Me.Label45.TabIndex = 28
@@ -387,7 +387,7 @@
         '
         'Label21
         '
-        Me.Label21.Location = New System.Drawing.Point(638, 138)
+        Me.Label21.Location = New System.Drawing.Point(512, 190)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(120, 20)
         Me.Label21.TabIndex = 29
@@ -395,7 +395,7 @@
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(764, 138)
+        Me.Label19.Location = New System.Drawing.Point(638, 190)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 20)
         Me.Label19.TabIndex = 30
@@ -403,39 +403,39 @@
         '
         'ComboBox7
         '
-        Me.ComboBox7.Location = New System.Drawing.Point(8, 164)
+        Me.ComboBox7.Location = New System.Drawing.Point(112, 112)
         Me.ComboBox7.Name = "ComboBox7"
-        Me.ComboBox7.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox7.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox7.TabIndex = 31
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(164, 164)
+        Me.ComboBox3.Location = New System.Drawing.Point(616, 112)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox3.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox3.TabIndex = 32
         '
         'ComboBox4
         '
-        Me.ComboBox4.Location = New System.Drawing.Point(320, 164)
+        Me.ComboBox4.Location = New System.Drawing.Point(364, 112)
         Me.ComboBox4.Name = "ComboBox4"
-        Me.ComboBox4.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox4.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox4.TabIndex = 33
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(476, 164)
+        Me.Label13.Location = New System.Drawing.Point(512, 112)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(120, 20)
+        Me.Label13.Size = New System.Drawing.Size(100, 20)
         Me.Label13.TabIndex = 34
-        Me.Label13.Text = ""
+        Me.Label13.Text = "حساب ادخال المواد"
         '
         'DataGridView1
         '
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.DataGridViewTextBoxColumn1, Me.Column12, Me.Column13, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 191)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 214)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
         Me.DataGridView1.TabIndex = 35
@@ -472,54 +472,54 @@
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(774, 191)
+        Me.Label3.Location = New System.Drawing.Point(260, 420)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(120, 20)
+        Me.Label3.Size = New System.Drawing.Size(100, 20)
         Me.Label3.TabIndex = 36
         Me.Label3.Text = ""
         '
         'ComboBox5
         '
-        Me.ComboBox5.Location = New System.Drawing.Point(8, 397)
+        Me.ComboBox5.Location = New System.Drawing.Point(364, 139)
         Me.ComboBox5.Name = "ComboBox5"
-        Me.ComboBox5.Size = New System.Drawing.Size(150, 21)
+        Me.ComboBox5.Size = New System.Drawing.Size(140, 21)
         Me.ComboBox5.TabIndex = 37
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(164, 397)
+        Me.Label18.Location = New System.Drawing.Point(260, 139)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(120, 20)
+        Me.Label18.Size = New System.Drawing.Size(100, 20)
         Me.Label18.TabIndex = 38
         Me.Label18.Text = ""
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(290, 397)
+        Me.TextBox9.Location = New System.Drawing.Point(616, 139)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox9.Size = New System.Drawing.Size(140, 20)
         Me.TextBox9.TabIndex = 39
         '
         'Label26
         '
-        Me.Label26.Location = New System.Drawing.Point(446, 397)
+        Me.Label26.Location = New System.Drawing.Point(512, 139)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(120, 20)
+        Me.Label26.Size = New System.Drawing.Size(100, 20)
         Me.Label26.TabIndex = 40
         Me.Label26.Text = ""
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(572, 397)
+        Me.TextBox8.Location = New System.Drawing.Point(112, 420)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(150, 20)
+        Me.TextBox8.Size = New System.Drawing.Size(140, 20)
         Me.TextBox8.TabIndex = 41
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(728, 397)
+        Me.Label25.Location = New System.Drawing.Point(8, 420)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(120, 20)
+        Me.Label25.Size = New System.Drawing.Size(100, 20)
         Me.Label25.TabIndex = 42
         Me.Label25.Text = ""
         '
@@ -559,7 +559,7 @@
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(854, 397)
+        Me.Button10.Location = New System.Drawing.Point(668, 420)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(100, 26)
         Me.Button10.TabIndex = 44
@@ -567,9 +567,9 @@
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(8, 429)
+        Me.PictureBox1.Location = New System.Drawing.Point(364, 420)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(100, 80)
+        Me.PictureBox1.Size = New System.Drawing.Size(100, 26)
         Me.PictureBox1.TabIndex = 45
         '
         'Form4
@@ -577,7 +577,7 @@
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(990, 525)
+        Me.ClientSize = New System.Drawing.Size(776, 452)
         Me.Controls.Add(Me.ListBox11)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.DomainUpDown1)
