@@ -24,11 +24,11 @@ Partial Public Class Form184
             For c = 0 To kk1
                 data_row1 = data_set1.Tables(0).Rows(c)
                 If c = 0 Then
-                    r1_n1 = data_row1("taa04")
+                    r1_n1 = data_row1("taa02")
                     ComboBox1.Items.Add(r1_n1)
                     r1_n2 = r1_n1
                 Else
-                    r1_n1 = data_row1("taa04")
+                    r1_n1 = data_row1("taa02")
                     ' A value is skipped only when it equals the one just before it in taa02
                     ' order, so equal values that are not adjacent in that order are listed again.
                     If r1_n1 <> r1_n2 Then

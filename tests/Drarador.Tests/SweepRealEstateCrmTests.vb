@@ -91,6 +91,19 @@ Public Class SweepRealEstateCrmTests
                     End Sub)
     End Sub
 
+    ' Cheque layout card (Form184, from Form1's Cheques menu item, whose menu the start hides): a saved card's name is
+    ' offered in the card-name list (it was filled from taa04, the printer label's column, and held one blank item).
+    <Fact>
+    Public Sub TheChequeLayoutListOffersTheSavedCardsName()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form184", Sub() ProgramFixture.MenuPath(f, "ButtonItem27").Last().PerformClick()), Form184)
+                        c.ComboBox1.Text = "SwLayout"
+                        c.ToolStripButton2.PerformClick()
+                        Assert.Contains("SwLayout", c.ComboBox1.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                    End Sub)
+    End Sub
+
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
         Application.DoEvents()
