@@ -599,7 +599,10 @@ Partial Public Class Form218
     End Sub
 
     ''' <summary>
-    ''' Writes one bond1 row: its 35 values go onto debt ... orderz and bon1 to bon20 by name (bond1 has bon1 to bon40).
+    ''' Writes one bond1 row: its 35 values go onto debt ... orderz and bon1 to bon20 by name. bon21 to bon40 are written
+    ''' as Form120's save writes them for a line with no VAT and no note, since Form120 browses and reads these journals
+    ''' too (Form120.9.vb:268-322) and a NULL there stops its load: bon24 (VAT) 0, bon25 1 on the journal's first line
+    ''' (no row of its number yet) and 0 on the others, the rest empty (bon27 too: the journal is posted, not a draft).
     ''' </summary>
     Sub insert_record(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String, ByVal t24 As String, ByVal t25 As String, ByVal t26 As String, ByVal t27 As String, ByVal t28 As String, ByVal t29 As String, ByVal t30 As String, ByVal t31 As String, ByVal t32 As String, ByVal t33 As String, ByVal t34 As String, ByVal t35 As String)
 
@@ -611,9 +614,12 @@ Partial Public Class Form218
         '   Open connection.
 
         oCmd2 = New SqlClient.SqlCommand("", oCmd.Connection)
-        prepare_insert(oCmd2, table_name & " (debt,credit,acount,declaration,dedate,bnumber,bkind,bnote,gacount,bal1,bal2,bname,brank,carde,orderz,bon1,bon2,bon3,bon4,bon5,bon6,bon7,bon8,bon9,bon10,bon11,bon12,bon13,bon14,bon15,bon16,bon17,bon18,bon19,bon20)", t1, t2, t3, t4, t5, t6, t7, t8, t9, t10, t11, t12, t13, t14, t15, t16, t17, t18, t19, t20, t21, t22, t23, t24, t25, t26, t27, t28, t29, t30, t31, t32, t33, t34, t35)
         Try
             oCmd.Connection.Open()
+            Dim oCmd3 As New SqlClient.SqlCommand("select count(*) from " & table_name & " where bnumber = @bnumber", oCmd.Connection)
+            oCmd3.Parameters.AddWithValue("@bnumber", If(t6, ""))
+            Dim erly As String = If(CInt(oCmd3.ExecuteScalar()) = 0, "1", "0")
+            prepare_insert(oCmd2, table_name & " (debt,credit,acount,declaration,dedate,bnumber,bkind,bnote,gacount,bal1,bal2,bname,brank,carde,orderz,bon1,bon2,bon3,bon4,bon5,bon6,bon7,bon8,bon9,bon10,bon11,bon12,bon13,bon14,bon15,bon16,bon17,bon18,bon19,bon20,bon21,bon22,bon23,bon24,bon25,bon26,bon27,bon28,bon29,bon30,bon31,bon32,bon33,bon34,bon35,bon36,bon37,bon38,bon39,bon40)", t1, t2, t3, t4, t5, t6, t7, t8, t9, t10, t11, t12, t13, t14, t15, t16, t17, t18, t19, t20, t21, t22, t23, t24, t25, t26, t27, t28, t29, t30, t31, t32, t33, t34, t35, "", "", "", "0", erly, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             '   Insert oCmd.
             oCmd2.ExecuteNonQuery()
 

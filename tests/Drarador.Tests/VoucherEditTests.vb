@@ -81,6 +81,32 @@ Public Class VoucherEditTests
                     End Sub)
     End Sub
 
+    ' Modules > service transactions (Form218) saves its journal (the client 100 against the fees account), then
+    ' Vouchers > journal entry (Form120) opens it with "last" without a message, and its save leaves the journal's
+    ' lines in bond1 (the load stopped at the NULL note bon26 with A5635, and the save wrote its empty grid over them;
+    ' now the load reads bon2 1 and the save refuses the service transaction's journal, as Form120.6.vb:220 says).
+    <Fact>
+    Public Sub AServiceJournalOpenedInTheJournalVoucherKeepsItsLines()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2437'").Single()("acom"))
+        Dim b = CStr(Rows("select * from treetable where anumber = '2438'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        Dim t = CType(Opened("Form218", Sub() ProgramFixture.ClickMenu(f, "ButtonItem111")), Form218)
+                        t.ToolStripButton1.PerformClick()
+                        t.TextBox13.Text = a : t.ComboBox8.Text = "B24F" : t.TextBox8.Text = "100"
+                        t.ComboBox1.Text = b : t.ComboBox2.Text = b : t.ComboBox10.Text = b : t.ComboBox3.Text = b
+                        t.ToolStripButton2.PerformClick()
+                        Dim number = Rows("select * from bond1 order by bnumber").Last()("bnumber")
+                        Dim v = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
+                        Dim shown = boxes.Texts.Count
+                        v.ToolStripButton9.PerformClick()
+                        Dim loaded = boxes.Texts.Count = shown AndAlso v.ToolStripTextBox1.Text = CStr(number)
+                        v.ToolStripButton2.PerformClick()
+                        Application.DoEvents()
+                        Assert.True(loaded AndAlso Rows("select * from bond1 where bnumber = " & CStr(number)).Count = 2, String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' The company as FormEventsBTests makes it (financial year, a store), the accounts 2437 and 2438 added in the
     ' accounts tree (Form113), and a box chosen in the voucher options (Form109) for the vouchers that have none.
     Private Function Company() As Form1
