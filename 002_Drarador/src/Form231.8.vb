@@ -422,6 +422,19 @@ Partial Public Class Form231
         End Try
     End Sub
 
+    ' The item page's units as New gives them (new_mat), also set when the page opens (Process1_Exited).
+    Sub new_unites()
+        If tarkhname = "نبيل حداد" Then
+            ComboBox1.Text = "كغ"
+            ComboBox8.Text = "شوال"
+            TextBox28.Text = 0
+        Else
+            ComboBox1.Text = "قطعة"
+            ComboBox8.Text = "قطعة"
+            TextBox28.Text = 1
+        End If
+    End Sub
+
     ''' <summary>
     ''' Clears the item entry form to defaults, reloads the item list and rebuilds the store grid,
     ''' then moves to TabPage3.
@@ -499,15 +512,7 @@ Partial Public Class Form231
             Label142.BackColor = Color.FromArgb(color1)
             unites_in()
 
-            If tarkhname = "نبيل حداد" Then
-                ComboBox1.Text = "كغ"
-                ComboBox8.Text = "شوال"
-                TextBox28.Text = 0
-            Else
-                ComboBox1.Text = "قطعة"
-                ComboBox8.Text = "قطعة"
-                TextBox28.Text = 1
-            End If
+            new_unites()
 
 
             TextBox33.Text = "0"

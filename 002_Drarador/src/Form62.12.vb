@@ -409,6 +409,20 @@ Partial Public Class Form62
     End Sub
 
 
+    ' The item page's units as New gives them (new_mat), also set when the page opens (Process1_Exited). One account
+    ' code gets its own default units and a TextBox28 value of 0. Every other code gets the same unit for both boxes and 1.
+    Sub new_unites()
+        If acc_code = "B10199" Then
+            ComboBox1.Text = "كغ"
+            ComboBox8.Text = "كيس"
+            TextBox28.Text = 0
+        Else
+            ComboBox1.Text = "قطعة"
+            ComboBox8.Text = "قطعة"
+            TextBox28.Text = 1
+        End If
+    End Sub
+
     Sub new_mat()
         Try
             ' Item rows are those with mchek 1, 4, 5, 6 or 7. Label5 shows their count, for
@@ -470,17 +484,7 @@ Partial Public Class Form62
             TextBox29.Text = "2"
             Label142.BackColor = Color.FromArgb(color1)
             unites_in()
-            ' One account code gets its own default units and a TextBox28 value of 0. Every other
-            ' code gets the same unit for both boxes and 1.
-            If acc_code = "B10199" Then
-                ComboBox1.Text = "كغ"
-                ComboBox8.Text = "كيس"
-                TextBox28.Text = 0
-            Else
-                ComboBox1.Text = "قطعة"
-                ComboBox8.Text = "قطعة"
-                TextBox28.Text = 1
-            End If
+            new_unites()
             TextBox42.Text = bas680
             TextBox33.Text = "0"
             ComboBox7.Text = "بضاعة آخر مدة -1004"

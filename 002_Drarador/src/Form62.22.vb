@@ -856,15 +856,7 @@ Partial Public Class Form62
             ProgressBar1.Value = 40
             unites_in()
             ' The item page's kind and units as New (new_mat) sets them, for an item typed and saved without New.
-            If acc_code = "B10199" Then
-                ComboBox1.Text = "كغ"
-                ComboBox8.Text = "كيس"
-                TextBox28.Text = 0
-            Else
-                ComboBox1.Text = "قطعة"
-                ComboBox8.Text = "قطعة"
-                TextBox28.Text = 1
-            End If
+            new_unites()
             RadioButton1.Checked = True
 
             ' close_lan "1" and "3" share the Arabic columns. Any other value than 1, 2 or 3
