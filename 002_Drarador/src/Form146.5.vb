@@ -10,39 +10,18 @@ Partial Public Class Form146
     ''' </summary>
     Public Sub lod_c4_3_2_19_1()
         Try
-            Dim ds As DataSet
             ComboBox4.Items.Clear()
-            ds = New DataSet
-            Dim da4 As New SqlDataAdapter("select * from treetable where cchek = 0 or cchek = 1 order by fraction asc", CSUD)
-            da4.Fill(ds)
-            For Each r As DataRow In ds.Tables(0).Rows
-                ComboBox4.Items.Add(r("acom"))
-            Next
+            fill_list(ComboBox4.Items, "select * from treetable where cchek = 0 or cchek = 1 order by fraction asc", "acom")
             ComboBox3.Items.Clear()
-            ds = New DataSet
-            Dim da3 As New SqlDataAdapter("select * from currency ", CSUD)
-            da3.Fill(ds)
-            For Each r As DataRow In ds.Tables(0).Rows
-                ComboBox3.Items.Add(r("cname"))
-            Next
+            fill_list(ComboBox3.Items, "select * from currency ", "cname")
             ComboBox2.Items.Clear()
             ComboBox1.Items.Clear()
-            ds = New DataSet
-            Dim da2 As New SqlDataAdapter("select * from stores1 order by sdef asc", CSUD)
-            da2.Fill(ds)
-            For Each r As DataRow In ds.Tables(0).Rows
-                ComboBox1.Items.Add(r("sname"))
-            Next
+            fill_list(ComboBox1.Items, "select * from stores1 order by sdef asc", "sname")
             ' ComboBox2 holds the invoice's branch (bill40): the branches' names as the invoices store
             ' them (taa01, as Form263 lists its ToolStripComboBox2), in either interface.
-            ds = New DataSet
-            Dim da26 As New SqlDataAdapter("select * from drarador026 ", CSUD)
-            da26.Fill(ds)
-            For Each r As DataRow In ds.Tables(0).Rows
-                ComboBox2.Items.Add(r("taa01"))
-            Next
+            fill_list(ComboBox2.Items, "select * from drarador026 ", "taa01")
             ComboBox19.Items.Clear()
-            ds = New DataSet
+            Dim ds As New DataSet
             Dim da19 As New SqlDataAdapter("select * from mklfa where mklfa8 =1 order by mklfa2 asc", CSUD)
             da19.Fill(ds)
             For ii As Integer = 0 To ds.Tables(0).Rows.Count - 1

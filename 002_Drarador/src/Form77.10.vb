@@ -71,15 +71,6 @@ Partial Public Class Form77
         End Try
     End Sub
 
-    Private Sub fill_list(items As ComboBox.ObjectCollection, sql As String, col As String)
-        Dim ds As New DataSet
-        Dim da As New SqlDataAdapter(sql, CSUD)
-        da.Fill(ds)
-        For Each r As DataRow In ds.Tables(0).Rows
-            items.Add(r(col))
-        Next
-    End Sub
-
     Private Sub Form77_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             Call Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "خروج", "Exit", "فواتير استيراد وتكليف", "Import invoice and costs", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "", "", "", "", "", "", "", "", "", "")

@@ -2270,4 +2270,15 @@ Module Module1
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Adds column col of each row that sql selects to a list's items (Form77, Form146).
+    ''' </summary>
+    Public Sub fill_list(items As ComboBox.ObjectCollection, sql As String, col As String)
+        Dim ds As New DataSet
+        Dim da As New SqlClient.SqlDataAdapter(sql, CSUD)
+        da.Fill(ds)
+        For Each r As DataRow In ds.Tables(0).Rows
+            items.Add(r(col))
+        Next
+    End Sub
 End Module
