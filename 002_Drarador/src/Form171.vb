@@ -752,6 +752,7 @@ Public Class Form171
                 ' Creates 50 blank rows. A card with more staff rows fails at the first row past
                 ' them, and the catch below skips the rest of the load.
                 DataGridView1.Rows.Add(50)
+                DataGridView1.EndEdit()
                 strSQL2 = "select * from drarador33 where taa01 = '" & t1 & "' and taa24 ='2'"
                 data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
                 data_set2 = New DataSet()

@@ -663,6 +663,7 @@ Public Class Form209
                 ' them by index from row 0.
                 DataGridView1.Rows.Clear()
                 DataGridView1.Rows.Add(50)
+                DataGridView1.EndEdit()
 
                 strSQL2 = "select * from drarador45 where taa01 = '" & t1 & "' and taa24 ='2'"
                 data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)

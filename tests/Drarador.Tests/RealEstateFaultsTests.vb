@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 
 ' Issue 38: the lease contracts (Form5) with the rent (Form144) and sale (Form149) contracts in the same table, the
-' tenants' dues (Form161) and the employees directory (Form123), each driven from Form1 as a user does it.
+' tenants' dues (Form161), the employees directory (Form123) and the maintenance card (Form171), each driven from Form1
+' as a user does it.
 <Collection("program")>
 Public Class RealEstateFaultsTests
     Private ReadOnly program As ProgramFixture
@@ -138,6 +139,26 @@ Public Class RealEstateFaultsTests
                     End Sub)
         Dim saved = Rows("select * from employee where ename like 'RfEmployee%' order by enumber")
         Assert.Equal({"938101", "938102"}, saved.Select(Function(r) CStr(r("enumber"))).ToArray())
+    End Sub
+
+    ' A maintenance card (Form171) with two staff rows, loaded again and saved with a new note, keeps both staff rows
+    ' (the load left row 0's name blank, so the save deleted the card's staff rows and wrote none back).
+    <Fact>
+    Public Sub AnEditedMaintenanceCardKeepsItsStaff()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim s = CType(Opened("Form152", Sub() ProgramFixture.ClickMenu(f, "ButtonItem117")), Form152)
+                        Dim c = CType(Opened("Form171", Sub() s.BubbleButton3.PerformClick()), Form171)
+                        c.TextBox2.Text = "RfMaintCo" : c.ComboBox3.Text = "KSA"
+                        c.DataGridView1.Rows(0).Cells("Column2").Value = "RfStaff One"
+                        c.DataGridView1.Rows(1).Cells("Column2").Value = "RfStaff Two"
+                        c.ToolStripButton2.PerformClick()
+                        Assert.Equal(2, Rows("select * from drarador33 where taa06 like 'RfStaff%'").Count)
+                        c.ToolStripButton9.PerformClick()
+                        c.TextBox9.Text = "RfEdited"
+                        c.ToolStripButton2.PerformClick()
+                        Assert.Equal(2, Rows("select * from drarador33 where taa06 like 'RfStaff%'").Count)
+                    End Sub)
     End Sub
 
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
