@@ -1002,9 +1002,9 @@ Partial Class Form20
         '
         'GroupBox10
         '
-        Me.GroupBox10.Location = New System.Drawing.Point(542, 8)
+        Me.GroupBox10.Location = New System.Drawing.Point(774, 246)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(394, 82)
+        Me.GroupBox10.Size = New System.Drawing.Size(208, 72)
         Me.GroupBox10.TabIndex = 85
         Me.GroupBox10.Text = "تنبيه"
         Me.GroupBox10.Visible = False
@@ -1019,15 +1019,15 @@ Partial Class Form20
         '
         'Label75
         '
-        Me.Label75.Location = New System.Drawing.Point(8, 20)
+        Me.Label75.Location = New System.Drawing.Point(114, 46)
         Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(120, 20)
+        Me.Label75.Size = New System.Drawing.Size(88, 20)
         Me.Label75.TabIndex = 87
         Me.Label75.Text = "خيارات الفواتير"
         '
         'Button19
         '
-        Me.Button19.Location = New System.Drawing.Point(8, 46)
+        Me.Button19.Location = New System.Drawing.Point(8, 42)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New System.Drawing.Size(100, 26)
         Me.Button19.TabIndex = 88
@@ -1035,11 +1035,11 @@ Partial Class Form20
         '
         'Label76
         '
-        Me.Label76.Location = New System.Drawing.Point(134, 20)
+        Me.Label76.Location = New System.Drawing.Point(8, 14)
         Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(120, 20)
+        Me.Label76.Size = New System.Drawing.Size(192, 28)
         Me.Label76.TabIndex = 89
-        Me.Label76.Text = ""
+        Me.Label76.Text = "الرجاء تعريف حساب رأس مال افتراضي للفاتورة"
         '
         'MainMenu1
         '
