@@ -187,7 +187,7 @@
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(100, 20)
         Me.Label207.TabIndex = 3
-        Me.Label207.Text = ""
+        Me.Label207.Text = "مركز الكلفة"
         '
         'ComboBox19
         '
@@ -202,7 +202,7 @@
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(100, 20)
         Me.Label4.TabIndex = 5
-        Me.Label4.Text = ""
+        Me.Label4.Text = "درجة السرية"
         '
         'Label9
         '
@@ -225,7 +225,7 @@
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(100, 20)
         Me.Label2.TabIndex = 8
-        Me.Label2.Text = ""
+        Me.Label2.Text = "تاريخ الفاتورة"
         '
         'DateTimePicker1
         '
@@ -491,7 +491,7 @@
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(100, 20)
         Me.Label18.TabIndex = 38
-        Me.Label18.Text = ""
+        Me.Label18.Text = "الوحدة"
         '
         'TextBox9
         '
