@@ -109,6 +109,7 @@ Public Class Form82
             For ii = 0 To kk5
                 data_row5 = data_set5.Tables(0).Rows(ii)
                 DataGridView3.Rows.Add()
+                DataGridView3.EndEdit()
                 ' A bshow2 value that is not in Column20.Items makes the combo cell raise
                 ' DataError.
                 DataGridView3.Rows(ii).Cells("Column20").Value = data_row5("bshow2")
