@@ -176,8 +176,14 @@
         '
         'DomainUpDown1
         '
+        Me.DomainUpDown1.Items.Add("5")
+        Me.DomainUpDown1.Items.Add("4")
+        Me.DomainUpDown1.Items.Add("3")
+        Me.DomainUpDown1.Items.Add("2")
+        Me.DomainUpDown1.Items.Add("1")
         Me.DomainUpDown1.Location = New System.Drawing.Point(616, 58)
         Me.DomainUpDown1.Name = "DomainUpDown1"
+        Me.DomainUpDown1.ReadOnly = True
         Me.DomainUpDown1.Size = New System.Drawing.Size(140, 20)
         Me.DomainUpDown1.TabIndex = 2
         '

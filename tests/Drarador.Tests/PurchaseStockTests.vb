@@ -30,7 +30,8 @@ Public Class PurchaseStockTests
                     End Sub)
     End Sub
 
-    ' Stores > store priorities (Form82): the store list is filled at Load and a user's priority row is saved.
+    ' Stores > store priorities (Form82): the store list is filled at Load and a user's priority row is saved; reloaded
+    ' and saved with a new priority, it keeps its store (the reload's first store was blanked, and the save lost it).
     <Fact>
     Public Sub StorePrioritiesAreSaved()
         Dim f = Company()
@@ -44,8 +45,14 @@ Public Class PurchaseStockTests
                         Edit(s.DataGridView3, "Column23", "1")
                         s.ToolStripButton2.PerformClick()
                         Assert.True(Rows("select * from bshow4").Count > 0, String.Join(" // ", boxes.Texts))
+                        s.Close()
+                        s = CType(Opened("Form82", Sub() ProgramFixture.ClickMenu(f, "ButtonItem19")), Form82)
+                        s.ComboBox7.Text = ProgramFixture.User
+                        Application.DoEvents()
+                        Edit(s.DataGridView3, "Column23", "2")
+                        s.ToolStripButton2.PerformClick()
                     End Sub)
-        Assert.Contains(Rows("select * from bshow4 where bshow1 = '" & ProgramFixture.User & "'"), Function(r) CStr(r("bshow2")) = store)
+        Assert.Contains(Rows("select * from bshow4 where bshow1 = '" & ProgramFixture.User & "'"), Function(r) CStr(r("bshow2")) = store AndAlso CStr(r("bshow3")) = "2")
     End Sub
 
     ' Control panel > invoice options: the goods-in debit account (TextBox252, bas657) is shown again when the
