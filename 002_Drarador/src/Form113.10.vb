@@ -155,7 +155,10 @@ Partial Public Class Form113
                 Label22.Text = kk9 + 1
 
 
-                ' The tree is rebuilt from scratch, so nodes from before the save are dropped.
+                ' The tree is rebuilt from scratch, so nodes from before the save are dropped. The selection is
+                ' cleared first: removing a selected node may select another one, and its AfterSelect would make
+                ' that account the one the next save edits.
+                TreeView1.SelectedNode = Nothing
                 TreeView1.Nodes.Clear()
 
                 ProgressBar1.Value = 60

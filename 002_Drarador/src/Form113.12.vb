@@ -351,6 +351,7 @@ Partial Public Class Form113
                     MsgBox("لقد تم حذف الحساب بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
 
                     'update treeview
+                    TreeView1.SelectedNode = Nothing
                     TreeView1.Nodes.Clear()
                     Dim data_set3 = New DataSet
                     Try

@@ -408,6 +408,7 @@ Partial Public Class Form113
             data_adapter8.Fill(records2)
             num = records2.Tables(0).Rows.Count - 1
             ' The tree is cleared and rebuilt in full from treetable.
+            TreeView1.SelectedNode = Nothing
             TreeView1.Nodes.Clear()
             ProgressBar1.Value = 60
 

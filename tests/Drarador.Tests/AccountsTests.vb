@@ -37,6 +37,33 @@ Public Class AccountsTests
         Assert.Single(Rows("select * from treetable where anumber = '9243' and aname = 'AcAfterTwo'"))
     End Sub
 
+    ' Chart of accounts (Form113): in a company with two main accounts, each with a sub-account, two accounts saved one
+    ' after the other without New are both added (the rebuild after the first add selected another main account, and
+    ' the second save renamed it) and every other account keeps its name.
+    <Fact>
+    Public Sub TwoAccountsSavedInARowAreBothAdded()
+        Dim f = program.MainForm()
+        Dim before As New List(Of String)
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        For Each acc In {"9611:AcMainOne:", "961101:AcSubOne:AcMainOne  -9611", "9612:AcMainTwo:", "961201:AcSubTwo:AcMainTwo  -9612"}
+                            Dim p = acc.Split(":"c)
+                            a.ToolStripButton1.PerformClick()
+                            a.TextBox1.Text = p(0) : a.TextBox2.Text = p(1) : a.TextBox3.Text = p(2)
+                            a.ToolStripButton2.PerformClick()
+                        Next
+                        a.Close()
+                        before.AddRange(Rows("select * from treetable").Select(Function(r) CStr(r("acom"))))
+                        a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        For Each acc In {"9613:AcInRowOne", "9614:AcInRowTwo"}
+                            a.TextBox1.Text = acc.Split(":"c)(0) : a.TextBox2.Text = acc.Split(":"c)(1) : a.TextBox3.Text = ""
+                            a.ToolStripButton2.PerformClick()
+                        Next
+                    End Sub)
+        Dim after = Rows("select * from treetable").Select(Function(r) CStr(r("acom"))).ToList()
+        Assert.Equal(before.Concat({"AcInRowOne  -9613", "AcInRowTwo  -9614"}).OrderBy(Function(x) x), after.OrderBy(Function(x) x))
+    End Sub
+
     ' Report texts (Form69, opened by a double-click on Form1's logo): the first save of a report's texts for a user
     ' lands in the row the report's first selection inserted.
     <Fact>
