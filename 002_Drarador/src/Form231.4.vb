@@ -60,6 +60,7 @@ Partial Public Class Form231
 
         Try
             ' Both views are cleared first because every call rebuilds them from scratch.
+            TreeView1.SelectedNode = Nothing
             TreeView1.Nodes.Clear()
             ListView2.Items.Clear()
 

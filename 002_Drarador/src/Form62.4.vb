@@ -48,6 +48,7 @@ Start:
 909090:
             ' Both views are cleared here, after the Start label, so each restart after a repair
             ' builds them again from an empty state.
+            TreeView1.SelectedNode = Nothing
             TreeView1.Nodes.Clear()
             ListView2.Items.Clear()
             ProgressBar1.Value = 50

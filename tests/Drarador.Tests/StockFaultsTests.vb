@@ -182,6 +182,39 @@ Public Class StockFaultsTests
                     End Sub)
     End Sub
 
+    ' Directories > Items directory (Form62) and Stores > Items directory (tree) (Form231): a group found by the search
+    ' and deleted, then Delete pressed again, removes no other row (the tree's rebuild selected the later roots). The
+    ' codes sort Form231's groups after another root: its search cannot load the first root, selected at opening.
+    <Fact>
+    Public Sub ASecondDeleteAfterAGroupIsDeletedRemovesNoOtherRow()
+        Dim f = Company()
+        Dim ctl = Function(c As Form, name As String) c.Controls.Find(name, True)(0)
+        Dim click = Sub(c As Form, name As String) CType(c.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(c), ToolStripItem).PerformClick()
+        For Each s In {({"Form62", "ButtonItem0202", "ToolStripButton6", "ToolStripButton7", "ToolStripButton11", "ZZA62"}), ({"Form231", "ButtonItem119", "ToolStripButton1", "ToolStripButton2", "ToolStripButton3", "ZZB231"})}
+            Dim code = s(5)
+            WithScreens(Sub()
+                            Dim c = Opened(s(0), Sub() ProgramFixture.ClickMenu(f, s(1)))
+                            For Each g In {code & "A", code & "B"}
+                                CType(ctl(c, "TabControl1"), TabControl).SelectedTab = CType(ctl(c, "TabPage2"), TabPage)
+                                Application.DoEvents()
+                                click(c, s(2))
+                                ctl(c, "TextBox1").Text = g : ctl(c, "TextBox2").Text = "Group" & g
+                                click(c, s(3))
+                            Next
+                        End Sub)
+            Dim before = Rows("select * from treetable1").Count
+            WithScreens(Sub()
+                            Dim c = Opened(s(0), Sub() ProgramFixture.ClickMenu(f, s(1)))
+                            ctl(c, "TextBox59").Text = "Group" & code & "A"
+                            CType(ctl(c, "ListBox12"), ListBox).SelectedIndex = 0
+                            Raise(ctl(c, "ListBox12"), "OnDoubleClick", EventArgs.Empty)
+                            click(c, s(4))
+                            click(c, s(4))
+                        End Sub)
+            Assert.Equal(before - 1, Rows("select * from treetable1").Count)
+        Next
+    End Sub
+
     ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
     ' box 4202 when cash, on the payment kind given (Nothing: the one the invoice starts on); its full name.
     Private Function Bought(f As Form1, code As String, name As String, qty As Integer, kind As String) As String
