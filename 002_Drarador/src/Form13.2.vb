@@ -311,6 +311,7 @@ Partial Public Class Form13
     '----------------------------------------
     Public Sub lod_tree()
         Try
+            TreeView1.SelectedNode = Nothing
             TreeView1.Nodes.Clear()
             ProgressBar1.Value = 50
             Dim ip1, ip2 As Integer

@@ -247,6 +247,28 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Directories > cost centres (Form13), main centres B13 Sales and B13 Admin: with B13 Sales chosen, two sub-centres
+    ' added one after the other through "new sub-centre" are both saved under B13 Sales.
+    <Fact>
+    Public Sub TheSecondSubCentreIsSavedUnderTheChosenCentre()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form13", Sub() ProgramFixture.ClickMenu(f, "ButtonItem22")), Form13)
+                        For Each n In {"B13 Sales", "B13 Admin"}
+                            c.ToolStripButton1.PerformClick()
+                            c.TextBox5.Text = n
+                            c.ToolStripButton2.PerformClick()
+                        Next
+                        c.TreeView1.SelectedNode = c.TreeView1.Nodes.Cast(Of TreeNode)().Single(Function(x) x.Text = "B13 Sales")
+                        c.ToolStripMenuItem1.PerformClick()
+                        For Each n In {"B13 Showroom", "B13 Warehouse"}
+                            c.TextBox5.Text = n
+                            c.ToolStripButton2.PerformClick()
+                        Next
+                        Assert.Equal(2, Rows("select * from mklfa where mklfa9 = 'B13 Sales'").Count)
+                    End Sub)
+    End Sub
+
     ' A payment voucher (Form6) opened from its menu: the user leaves the number box for the grid, types a line of
     ' 45 on the account a with the statement, and adds it (through the allowance box when that shows). What went
     ' wrong, or "" when the line was saved under the number the box showed.
