@@ -686,14 +686,14 @@ Partial Class Form113
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(8, 327)
+        Me.TextBox2.Location = New System.Drawing.Point(576, 353)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(150, 20)
         Me.TextBox2.TabIndex = 40
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(164, 327)
+        Me.TextBox4.Location = New System.Drawing.Point(732, 353)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(150, 20)
         Me.TextBox4.TabIndex = 41
