@@ -1580,7 +1580,7 @@ Partial Class Form103
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(476, 360)
+        Me.Button11.Location = New System.Drawing.Point(708, 360)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(100, 26)
         Me.Button11.TabIndex = 58
@@ -1695,7 +1695,7 @@ Partial Class Form103
         '
         'PictureBox2
         '
-        Me.PictureBox2.Location = New System.Drawing.Point(464, 392)
+        Me.PictureBox2.Location = New System.Drawing.Point(464, 438)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(100, 80)
         Me.PictureBox2.TabIndex = 63

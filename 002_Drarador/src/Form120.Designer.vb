@@ -489,7 +489,7 @@ Partial Class Form120
         '
         'ButtonX9
         '
-        Me.ButtonX9.Location = New System.Drawing.Point(464, 383)
+        Me.ButtonX9.Location = New System.Drawing.Point(464, 437)
         Me.ButtonX9.Name = "ButtonX9"
         Me.ButtonX9.Size = New System.Drawing.Size(100, 26)
         Me.ButtonX9.TabIndex = 19
@@ -497,7 +497,7 @@ Partial Class Form120
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(570, 383)
+        Me.Label17.Location = New System.Drawing.Point(570, 437)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 20)
         Me.Label17.TabIndex = 20
