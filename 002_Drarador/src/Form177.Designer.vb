@@ -702,9 +702,9 @@ Partial Class Form177
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column15, Me.Column12, Me.Column5, Me.Column32, Me.Column13, Me.Column21, Me.Column22, Me.Column23, Me.Column3, Me.Column4, Me.Column19, Me.Column7, Me.Column8, Me.Column17, Me.Column11, Me.Column18, Me.Column27, Me.Column28, Me.Column29, Me.Column26})
         Me.DataGridView1.ContextMenuStrip = Me.ContextMenuStrip1
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 402)
+        Me.DataGridView1.Location = New System.Drawing.Point(8, 432)
         Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(760, 200)
+        Me.DataGridView1.Size = New System.Drawing.Size(760, 170)
         Me.DataGridView1.TabIndex = 14
         '
         'Column1
