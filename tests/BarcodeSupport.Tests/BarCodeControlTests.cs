@@ -33,5 +33,18 @@ namespace BarcodeSupport.Tests
             var control = new BarCodeControl { Symbology = Symbology.Code128Auto, CodeToEncode = "ITEM-000123", X = 2 };
             Assert.Equal("ITEM-000123", ReadBack(control));
         }
+
+        [Fact]
+        public void DrawingToACallersGraphicsLeavesItUsable()
+        {
+            var control = new BarCodeControl { Symbology = Symbology.Code128Auto, CodeToEncode = "ITEM-000123", X = 2 };
+            using (var image = new Bitmap(400, 200))
+            using (var graphics = Graphics.FromImage(image))
+            {
+                control.generateBarcode(graphics);
+                graphics.FillRectangle(Brushes.Red, 0, 0, 1, 1);
+                Assert.Equal(Color.Red.ToArgb(), image.GetPixel(0, 0).ToArgb());
+            }
+        }
     }
 }

@@ -71,11 +71,6 @@ namespace KeepAutomation.Barcode.Windows
 			// pixels, whatever units the incoming Graphics used before.
 			graphics.PageScale = 1;
 			barcode.generateBarcodeToGraphics(graphics);			
-			if(graphics!= null)
-			{
-				graphics.Dispose();
-				graphics = null;
-			}
 		}
 
 		/// <summary>
