@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 21: the chart of accounts' statement grid shows each movement under the headers of the cells the code fills.
+' The chart of accounts' statement grid shows each movement under the headers of the cells the code fills.
 <Collection("program")>
 Public Class AccountStatementColumnsTests
     Private ReadOnly program As ProgramFixture

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 24: accounts, vouchers, report texts, users and directories, each job driven from Form1 as a user does it.
+' Accounts, vouchers, report texts, users and directories, each job driven from Form1 as a user does it.
 <Collection("program")>
 Public Class AccountsTests
     Private ReadOnly program As ProgramFixture

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 21: the items guide's assembled-item grid (Form62, Options tab, DataGridView2) writes the component's price at
+' The items guide's assembled-item grid (Form62, Options tab, DataGridView2) writes the component's price at
 ' index 5 and the line total (quantity * price) at index 6, and reads its totals under the names Column16 ("السعر")
 ' and Column17 ("الإجمالي"); the layout has those two columns there, the cost total Column41 after them.
 <Collection("program")>

@@ -114,7 +114,7 @@ Public Class CaptionsTests
         "Form87.Label104", "Form87.Label105", "Form87.Label106", "Form87.Label107", "Form87.Label109",
         "Form87.Label110", "Form87.Label118"}
 
-    ' Issue 39: the file options, the cheque layout card, the maintenance contract card and report, the payment order,
+    ' The file options, the cheque layout card, the maintenance contract card and report, the payment order,
     ' the service transaction, the total sales journal, the manufacturing order, the instalment card and the card
     ' name each input box by a label beside it: no visible label right beside a text, list, date or number box is empty.
     <Fact>
@@ -141,7 +141,7 @@ Public Class CaptionsTests
         Assert.True(empty.Count = 0, "empty labels beside input boxes: " & String.Join(", ", empty))
     End Sub
 
-    ' Issue 39: the file options' stock account box, which the save insists on, has its caption beside it.
+    ' The file options' stock account box, which the save insists on, has its caption beside it.
     <Fact>
     Public Sub StockAccountBoxHasItsCaption()
         program.MainForm()
@@ -153,7 +153,7 @@ Public Class CaptionsTests
         End Using
     End Sub
 
-    ' Issue 39: the instalment card's and the file options' main boxes have a caption beside them, and each "عرض
+    ' The instalment card's and the file options' main boxes have a caption beside them, and each "عرض
     ' الحسابات" stands beside the box whose account list it opens (BOX/LABEL).
     <Fact>
     Public Sub MainBoxesHaveTheirCaptions()

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 33: faults that cross screens, on the company made through File > New database: the log-in list, the settings
+' Faults that cross screens, on the company made through File > New database: the log-in list, the settings
 ' a new company leaves empty, Module5's loop variable shared by Form241's edit, and the clean-ups of unset accounts.
 <Collection("program")>
 Public Class CrossScreensTests

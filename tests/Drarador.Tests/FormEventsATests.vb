@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Xunit.Abstractions
 
-' Issue 14, forms 6 to 101: one event of each screen driven through the screen as a user does (opened from Form1's
+' Forms 6 to 101: one event of each screen driven through the screen as a user does (opened from Form1's
 ' menu or as its caller opens it, a label or button clicked, a cell typed in) and what its handler is meant to do checked.
 <Collection("program")>
 Public Class FormEventsATests

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 14, group B: each screen opened as the program opens it (its menu item) and one of the events it had no
+' Each screen opened as the program opens it (its menu item) and one of the events it had no
 ' handler for driven through it. Form132 is never opened by the program and Form215's CellContentClick does
 ' nothing (as in its report siblings), so neither has a test here.
 <Collection("program")>

@@ -1,4 +1,4 @@
-' Issue 39: layouts written since the first commit. The price levels of the sales invoice (Form103) stand in the
+' Layouts written since the first commit. The price levels of the sales invoice (Form103) stand in the
 ' grid's menu, not in the print button, whose every item prints with the item's text.
 <Collection("program")>
 Public Class LayoutFaultsTests

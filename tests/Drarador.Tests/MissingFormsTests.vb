@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' The forms that no file held (issue 12) and the forms whose layout code was missing (issue 13), opened from the
+' The forms that no file held and the forms whose layout code was missing, opened from the
 ' program's own callers and doing what the callers open them for.
 <Collection("program")>
 Public Class MissingFormsTests
@@ -249,7 +249,7 @@ Public Class MissingFormsTests
         End Using
     End Sub
 
-    ' Forms whose layout was written (issue 13), opened from their menu items: each control they declare stands in
+    ' Forms whose layout was written, opened from their menu items: each control they declare stands in
     ' its container on the form, each tool-strip item in its strip, and the grids have the columns the code reads by
     ' name ("Grid:numbers of its ColumnN;...").
     <Theory>

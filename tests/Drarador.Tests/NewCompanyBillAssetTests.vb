@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 19, on the company made through File > New database: the payment order (Form256) starts a new request and
+' On the company made through File > New database: the payment order (Form256) starts a new request and
 ' saves its line, the asset card (Form128) starts a new card and asks to save it, the total sales journal (Form165)
 ' leaves the first user's branch free, and a new sales invoice (Form263) has its rate.
 <Collection("program")>

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 19: the sales order (Form143) and the sales return (Form176) on the company made through File > New database.
+' The sales order (Form143) and the sales return (Form176) on the company made through File > New database.
 <Collection("program")>
 Public Class NewCompanyOrderReturnTests
     Private ReadOnly program As ProgramFixture

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 19: a company made through File > New database (Process4) has run the program's numbered upgrade steps, so it
+' A company made through File > New database (Process4) has run the program's numbered upgrade steps, so it
 ' has their settings defaults and the tables they make, and the tables its screens read and write that no step makes.
 <Collection("program")>
 Public Class NewCompanyTests

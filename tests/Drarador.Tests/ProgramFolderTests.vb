@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 20: the pictures and sounds the program opens from its own folder (pp1): the item card's blank picture in
+' The pictures and sounds the program opens from its own folder (pp1): the item card's blank picture in
 ' Form104's New, the point of sale's sounds (new.wav when a bill starts, Buzz.wav when an unsaved one is dropped, Cash.wav
 ' when one is saved).
 <Collection("program")>

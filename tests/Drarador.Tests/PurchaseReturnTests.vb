@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 22: the purchase return (Form241) takes its line columns where its code reads them by index and by name.
+' The purchase return (Form241) takes its line columns where its code reads them by index and by name.
 <Collection("program")>
 Public Class PurchaseReturnTests
     Private ReadOnly program As ProgramFixture

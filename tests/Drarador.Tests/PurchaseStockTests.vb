@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Purchase, stock and manufacturing jobs (issue 26), each driven through its screen from Form1's menus.
+' Purchase, stock and manufacturing jobs, each driven through its screen from Form1's menus.
 <Collection("program")>
 Public Class PurchaseStockTests
     Private ReadOnly program As ProgramFixture

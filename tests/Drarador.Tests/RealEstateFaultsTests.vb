@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 38: the lease contracts (Form5) with the rent (Form144) and sale (Form149) contracts in the same table, the
+' The lease contracts (Form5) with the rent (Form144) and sale (Form149) contracts in the same table, the
 ' tenants' dues (Form161), the employees directory (Form123) and the maintenance card (Form171), each driven from Form1
 ' as a user does it.
 <Collection("program")>

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 24: real estate (vacancy search, rent contracts, their terms, reminders and dues) and the support calls
+' Real estate (vacancy search, rent contracts, their terms, reminders and dues) and the support calls
 ' report, each job driven from Form1 as a user does it.
 <Collection("program")>
 Public Class RealEstateTests

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 37: reports run on a company whose accounts (37xx), invoice options, item R37 "Ink37", cash sales invoice of 3
+' Reports run on a company whose accounts (37xx), invoice options, item R37 "Ink37", cash sales invoice of 3
 ' and rent voucher of 40 were made through the program's screens.
 <Collection("program")>
 Public Class ReportFaultsTests

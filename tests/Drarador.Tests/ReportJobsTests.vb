@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Issue 28: the stock and sales reports on a company with a cash sales invoice made through the program's screens
+' The stock and sales reports on a company with a cash sales invoice made through the program's screens
 ' (accounts 28xx, the invoice options' accounts saved, item R28 "Ink28", 3 sold with the kind chosen from the
 ' invoice's payment list), each run from its menu item with the options it opens with.
 <Collection("program")>

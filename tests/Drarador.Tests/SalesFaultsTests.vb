@@ -1,11 +1,11 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Sales invoices and the point of sale (issue 34) through the program's own screens: the payment kind of a new
+' Sales invoices and the point of sale through the program's own screens: the payment kind of a new
 ' invoice and order, the journal rows of a deleted invoice, the VAT of an edited VAT invoice (Form103), the customer
 ' typed in full in Form103 and the point of sale's default branch under the English interface. The company gets its
 ' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
-' options the screens read are set as the options screen (Form72) sets them. Issue 43: the VAT of a VAT invoice edited twice,
+' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order.
 <Collection("program")>
 Public Class SalesFaultsTests
@@ -178,7 +178,7 @@ Public Class SalesFaultsTests
         Assert.True(delivered().Count = 0, String.Join(" // ", boxes.Texts))
     End Sub
 
-    ' Issue 49: a delivery-order sales invoice (Form263) brought back and edited keeps its goods-delivery rows (bas249)
+    ' A delivery-order sales invoice (Form263) brought back and edited keeps its goods-delivery rows (bas249)
     ' under its own number.
     <Fact>
     Public Sub AnEditedDeliveryOrderKeepsItsGoodsDeliveryRowsUnderItsNumber()

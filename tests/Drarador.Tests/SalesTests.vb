@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Sales, stock and point of sale jobs (issue 23) through the program's own screens: the sales invoice (Form263), the
+' Sales, stock and point of sale jobs through the program's own screens: the sales invoice (Form263), the
 ' point of sale (Form37), units (Form194), the items surplus (Form100) and the item card's rename (Form62). The
 ' company gets its own accounts (23xx), item (B23S) and units (b23...) made through the chart of accounts and the
 ' items directory; the invoice options the screens read are set as the options screen (Form72) sets them.

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issues 36 and 42: stock and manufacturing faults, each job driven through its screen from Form1's menus (accounts
+' Stock and manufacturing faults, each job driven through its screen from Form1's menus (accounts
 ' 36xx and 42xx, items I36... and I42..., the company's first store).
 <Collection("program")>
 Public Class StockFaultsTests
@@ -78,7 +78,7 @@ Public Class StockFaultsTests
                     End Sub)
     End Sub
 
-    ' Issue 42, Invoices > purchase invoice (Form115) of the new company: saved on the payment kind it starts on
+    ' Invoices > purchase invoice (Form115) of the new company: saved on the payment kind it starts on
     ' (as the company is made), the invoice adds its items to the stock with the purchase's stock code.
     <Fact>
     Public Sub APurchaseInvoiceOnTheKindItStartsOnAddsItsStock()
@@ -88,7 +88,7 @@ Public Class StockFaultsTests
         Assert.Equal({"4", "i6"}, {CStr(Val(CStr(row("a_in")))), CStr(row("mat11"))})
     End Sub
 
-    ' Issue 42, Invoices > material transfer (Form66): the transfer's out and in rows keep their quantities when
+    ' Invoices > material transfer (Form66): the transfer's out and in rows keep their quantities when
     ' Stores > item movement (Form35) recalculates the item (update_mat).
     <Fact>
     Public Sub TransferRowsSurviveTheRecalculation()
@@ -120,7 +120,7 @@ Public Class StockFaultsTests
         Assert.Equal(2.0, Val(CStr(Moves(item).Single(Function(r) CStr(r("bkind")) = "مناقلة إدخال")("a_in"))))
     End Sub
 
-    ' Issue 42, Invoices > opening goods invoice (Form80): its stock row keeps its quantity when Stores > item
+    ' Invoices > opening goods invoice (Form80): its stock row keeps its quantity when Stores > item
     ' movement (Form35) recalculates the item (update_mat). The capital and opening-goods accounts and the
     ' columns are given as Form72 saves them.
     <Fact>
@@ -146,7 +146,7 @@ Public Class StockFaultsTests
         Assert.Equal(5.0, Val(CStr(Moves(eraser).Single(Function(r) CStr(r("bkind")) = "أول مدة")("a_in"))))
     End Sub
 
-    ' Issue 49: an item typed on the item page of the items directory as it opens (Form62, and Form231 the same) and
+    ' An item typed on the item page of the items directory as it opens (Form62, and Form231 the same) and
     ' saved without New is a trading item (mchek 1) in the units and factor New gives it (قطعة from Units definition, 1),
     ' and the directory's item tree loads again with no message.
     <Fact>

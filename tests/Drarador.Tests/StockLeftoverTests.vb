@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Leftovers of issues 22 and 26 in the purchase return (Form241), the store priorities (Form82) and the groups
+' Faults left in the purchase return (Form241), the store priorities (Form82) and the groups
 ' (Form48), each driven through its screen from Form1's menus.
 <Collection("program")>
 Public Class StockLeftoverTests

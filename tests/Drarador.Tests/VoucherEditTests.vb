@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 24 item 9: vouchers with lines saved and edited from their screens as a user does.
+' Vouchers with lines saved and edited from their screens as a user does.
 <Collection("program")>
 Public Class VoucherEditTests
     Private ReadOnly program As ProgramFixture

@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
-' Issue 35: accounts and vouchers faults (receipt lines, instalment receipt's new row, opening entry's date,
-' the service transaction's client debit, instalment card on a full account name). Issue 44: the chart of accounts'
-' account kinds, the payment voucher's number, the receipt saved with no lines. Issue 50: the opening entry with
+' Accounts and vouchers faults (receipt lines, instalment receipt's new row, opening entry's date,
+' the service transaction's client debit, instalment card on a full account name). The chart of accounts'
+' account kinds, the payment voucher's number, the receipt saved with no lines. The opening entry with
 ' currencies (Form98) saved over an entry of Form20, and its store-edits box cancelled.
 <Collection("program")>
 Public Class VoucherFaultsTests

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Issue 24 item 9: a voucher's lines typed in its old DataGrid are kept and saved.
+' A voucher's lines typed in its old DataGrid are kept and saved.
 <Collection("program")>
 Public Class VoucherLinesTests
     Private ReadOnly program As ProgramFixture

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue 21: the payment voucher's (Form6) step labels each read the name of another step (the one that steps on read
+' The payment voucher's (Form6) step labels each read the name of another step (the one that steps on read
 ' "الأخير", the one that steps back "التالي"); each is found here by its caption and must take the step it names.
 <Collection("program")>
 Public Class VoucherStepCaptionsTests
