@@ -9,30 +9,30 @@ namespace BarcodeSupport
 	/// </summary>
 	internal class ValueParsers
 	{
-		internal static Symbology ParseSymbology(String sSymbology, Symbology default0)
+		internal static Symbology ParseSymbology(String sSymbology, Symbology _default)
 		{
 			try
 			{
 				// int.Parse throws on null, non-numeric or out-of-Int32 text, and the catch turns
-				// each case into default0. Surrounding spaces and a sign are accepted, so " 7"
+				// each case into _default. Surrounding spaces and a sign are accepted, so " 7"
 				// gives Code128Auto.
 				int symbologyType = int.Parse(sSymbology);
 				return (Symbology)symbologyType;
 			}
 			catch (Exception)
 			{
-				return default0;
+				return _default;
 			} 
 		}
 
-		internal static BarcodeUnit ParseBarcodeUnit(String _digits, BarcodeUnit _default)
+		internal static BarcodeUnit ParseBarcodeUnit(String _unit, BarcodeUnit _default)
 		{
-			if (_digits == null) return _default;
+			if (_unit == null) return _default;
 			// Names match in any letter case, but digits must match exactly, so " 1" or "01"
 			// yields the default. The int.Parse based parsers below accept such text.
-			if (_digits.ToUpper().Equals("PIXEL") || _digits.Equals("0")) return BarcodeUnit.Pixel;
-			if (_digits.ToUpper().Equals("CM") || _digits.Equals("1")) return BarcodeUnit.Cm;
-			if (_digits.ToUpper().Equals("INCH") || _digits.Equals("2")) return BarcodeUnit.Inch;
+			if (_unit.ToUpper().Equals("PIXEL") || _unit.Equals("0")) return BarcodeUnit.Pixel;
+			if (_unit.ToUpper().Equals("CM") || _unit.Equals("1")) return BarcodeUnit.Cm;
+			if (_unit.ToUpper().Equals("INCH") || _unit.Equals("2")) return BarcodeUnit.Inch;
 			return _default;
 		}
 
@@ -156,15 +156,15 @@ namespace BarcodeSupport
 			}
 		}
 
-		internal static QRCodeECL ParseQrCodeEcl(String _eclValue, QRCodeECL _default)
+		internal static QRCodeECL ParseQrCodeEcl(String _ecl, QRCodeECL _default)
 		{
-			if (_eclValue == null) return _default;
+			if (_ecl == null) return _default;
 			try
 			{
-				int _eclValueValue = int.Parse(_eclValue);
+				int _eclValue = int.Parse(_ecl);
 				// 0 to 3 maps to L, M, Q and H in that order, so "2" gives Q.
-				if ( _eclValueValue >= 0 && _eclValueValue <= 3)
-					return (QRCodeECL)_eclValueValue;
+				if ( _eclValue >= 0 && _eclValue <= 3)
+					return (QRCodeECL)_eclValue;
 				else
 					return _default ;
 			}
