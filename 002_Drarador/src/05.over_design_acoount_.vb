@@ -579,7 +579,7 @@ Public Class Form25
                 ElseIf wc = 2 Then
                     ' Credit-side limit: the stored excess is dif + mw. For example, dif -1200
                     ' with depo 1000 gives -200.
-                    If dif < mw Then
+                    If dif < -mw Then
                         fdeb(hh)
                         fcre(hh)
                         insert_record2("overbal", pri, dif, mw, dif + mw, x11, x12, x21, x22)
@@ -721,11 +721,15 @@ Public Class Form25
         DataGrid1.Visible = True
         If TextBox1.Text = "" Then
             Label4_Click(sender, e)
+            Exit Sub
         End If
         ' acount_exist sets acoex to 1 when the typed code has no treetable row. In that case the
         ' report stops and focus returns to the text box.
         acount_exist(TextBox1.Text)
         If acoex = 1 Then
+            acoex = 0
+            GroupBox1.Visible = True
+            DataGrid1.Visible = False
             TextBox1.Focus()
             Exit Sub
         End If
@@ -749,6 +753,7 @@ Public Class Form25
         mda.SelectCommand.Parameters.AddWithValue("@aprim", TextBox1.Text.Trim)
         ds = New DataSet()
         mda.Fill(ds)
+        oCmd.Connection.Close()
         ncont = ds.Tables(0).Rows.Count - 1
         ' ListBox2 to ListBox7 are hidden stores, one per tree level. Each account takes three
         ' items in the order acom, cchek, aprim: item 3*j is the code, 3*j+1 its cchek and 3*j+2
