@@ -31,9 +31,13 @@ Public Class CalendarCell
         ' CustomFormat takes effect only while Format is Custom.
         ctl.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         ctl.CustomFormat = "yyyy/MM/dd"
-        ' DBNull, Nothing or a non-date value make CDate throw, and the Catch then leaves the
-        ' picker on its previous date.
-        ctl.Value = CDate(Me.Value)
+        ' An empty value starts the picker on today's date; a non-date value makes CDate throw,
+        ' and the Catch then leaves the picker on its previous date.
+        If Convert.ToString(Me.Value) = "" Then
+            ctl.Value = DateTime.Now
+        Else
+            ctl.Value = CDate(Me.Value)
+        End If
 
         Catch ex As Exception
 
