@@ -49,6 +49,9 @@ Partial Public Class Form3
             dataAdapter1.Fill(dataSet1)
         Catch exc As Exception
             MessageBox.Show(exc.Message)
+            ' Label56_Click then stops as on a used number, and no account is added unchecked.
+            nu = 1
+            Exit Sub
         End Try
         ' An empty table gives -1, so both loops run zero times.
         Dim rowCount As Integer = (dataSet1.Tables("treetable").Rows.Count - 1)
@@ -270,6 +273,7 @@ Partial Public Class Form3
         data_adapter = New SqlDataAdapter(sSQL, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        conn.Close()
         ' Display the results.
         DisplayResults()
 
@@ -426,6 +430,7 @@ Partial Public Class Form3
         conn2.Open()
         Dim data_adapter4 As New SqlDataAdapter(sSQL, m_ConnectString)
         data_adapter4.Fill(data_set3)
+        conn2.Close()
         ' Display the results.
         DisplayResults()
         ' Initialize the controls to display the data.
