@@ -68,6 +68,10 @@ Public Class Form92
     ''' does.
     ''' </summary>
     Dim now_number_bill92 As Integer = 0
+    ''' <summary>
+    ''' Set by insert_record50 and update_record1 when their statement fails.
+    ''' </summary>
+    Dim save_failed As Boolean
     Private Sub Form92_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ToolStrip1.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
@@ -457,14 +461,17 @@ Public Class Form92
                 data_adapter3.Fill(data_set3)
                 kk3 = data_set3.Tables(0).Rows.Count - 1
                 ' A row with the current number means an edit; no row means a new invoice.
-                ' now_number_bill92 is set by New, by a save and by loading an invoice.
+                ' now_number_bill92 is set by New, by a save and by loading an invoice, and is 0
+                ' after a typed number that has no invoice.
                 If kk3 >= 0 Then
 
 
                     ' The update writes now_orderz back into taa30. That is the history order
                     ' loaded with this invoice, so an edit adds no history row.
-                    update_record1("drarador007", Modify_num(now_number_bill92), TextBox1.Text.Trim, TextBox8.Text.Trim, TextBox4.Text.Trim, TextBox3.Text.Trim, TextBox5.Text.Trim, dates2, TextBox7.Text.Trim, TextBox9.Text.Trim, dates5, ComboBox5.Text.Trim, TextBox13.Text.Trim, ComboBox3.Text.Trim, TextBox12.Text.Trim, TextBox14.Text.Trim, TextBox6.Text.Trim, TextBox10.Text.Trim, TextBox15.Text.Trim, dates3, dates5, TextBox11.Text.Trim, dates4, dates7, TextBox2.Text.Trim, dates1, ComboBox2.Text.Trim, ComboBox1.Text.Trim, ComboBox4.text.Trim, ComboBox19.Text.Trim, now_orderz, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                    MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    update_record1("drarador007", Modify_num(now_number_bill92), TextBox1.Text.Trim, TextBox8.Text.Trim, TextBox4.Text.Trim, TextBox3.Text.Trim, TextBox5.Text.Trim, dates2, TextBox7.Text.Trim, TextBox9.Text.Trim, dates5, ComboBox5.Text.Trim, TextBox13.Text.Trim, ComboBox3.Text.Trim, TextBox12.Text.Trim, TextBox14.Text.Trim, TextBox6.Text.Trim, TextBox10.Text.Trim, TextBox15.Text.Trim, dates3, dates6, TextBox11.Text.Trim, dates4, dates7, TextBox2.Text.Trim, dates1, ComboBox2.Text.Trim, ComboBox1.Text.Trim, ComboBox4.text.Trim, ComboBox19.Text.Trim, now_orderz, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    If Not save_failed Then
+                        MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    End If
                 Else
 
 
@@ -488,12 +495,13 @@ Public Class Form92
                     Dim num41 As String = "تذكرة طيران"
                     namze = ""
                     kind_m = ""
-                    Dim num42 As Integer = new_number
+                    get_number("drarador007")
+                    Dim num42 As Integer = new_number + 1
                     Dim num43 As String = ToolStripLabel3.Text
                     Dim num44 As String = dates1
                     Dim num45 As String = new_date
                     ' The history row is written first. insert_record50 reports its own errors
-                    ' without throwing, so a failed invoice insert does not remove this row.
+                    ' without throwing and sets save_failed, in which case this row is removed.
                     Insert_record69("history", orderz, num41, num42, num43, num44, num45, namze, kind_m, "", "")
                     ' The number is read again just before the insert instead of reusing the one
                     ' shown. The saved key is therefore the highest taa01 at this moment plus one.
@@ -504,7 +512,11 @@ Public Class Form92
                     ' Values are positional: t1 goes to taa01 and so on up to t50. orderz goes
                     ' into taa30 to link the history row written above, and the twenty trailing
                     ' empty strings fill taa31 to taa50.
-                    insert_record50("drarador007", Modify_num(new_number + 1), TextBox1.Text.Trim, TextBox8.Text.Trim, TextBox4.Text.Trim, TextBox3.Text.Trim, TextBox5.Text.Trim, dates2, TextBox7.Text.Trim, TextBox9.Text.Trim, dates5, ComboBox5.Text.Trim, TextBox13.Text.Trim, ComboBox3.Text.Trim, TextBox12.Text.Trim, TextBox14.Text.Trim, TextBox6.Text.Trim, TextBox10.Text.Trim, TextBox15.Text.Trim, dates3, dates5, TextBox11.Text.Trim, dates4, dates7, TextBox2.Text.Trim, dates1, ComboBox2.Text.Trim, ComboBox1.Text.Trim, ComboBox4.Text.Trim, ComboBox19.Text.Trim, orderz, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    insert_record50("drarador007", Modify_num(new_number + 1), TextBox1.Text.Trim, TextBox8.Text.Trim, TextBox4.Text.Trim, TextBox3.Text.Trim, TextBox5.Text.Trim, dates2, TextBox7.Text.Trim, TextBox9.Text.Trim, dates5, ComboBox5.Text.Trim, TextBox13.Text.Trim, ComboBox3.Text.Trim, TextBox12.Text.Trim, TextBox14.Text.Trim, TextBox6.Text.Trim, TextBox10.Text.Trim, TextBox15.Text.Trim, dates3, dates6, TextBox11.Text.Trim, dates4, dates7, TextBox2.Text.Trim, dates1, ComboBox2.Text.Trim, ComboBox1.Text.Trim, ComboBox4.Text.Trim, ComboBox19.Text.Trim, orderz, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    If save_failed Then
+                        delet_record4("history", "bar", orderz)
+                        Exit Sub
+                    End If
                     MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     ToolStripButton1_Click(sender, e)
                 End If
@@ -634,6 +646,7 @@ Public Class Form92
         Dim oCmd_Copy As New SqlClient.SqlCommand("", oCmd.Connection)
 
         Try
+            save_failed = False
             oCmd.Connection.Open()
             ' VALUES is positional, so the table must have exactly these fifty columns, in the
             ' order taa01 to taa50.
@@ -654,6 +667,7 @@ Public Class Form92
             oCmd_Copy.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2384")
+            save_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
@@ -679,6 +693,7 @@ Public Class Form92
             "taa32 = @t32, taa33 = @t33, taa34 = @t34, taa35 = @t35, taa36 = @t36, taa37 = @t37, taa38 = @t38, taa39 = @t39, taa40 = @t40," &
             "taa41 = @t41,taa42 = @t42, taa43 = @t43, taa44 = @t44, taa45 = @t45, taa46 = @t46, taa47 = @t47, taa48 = @t48, taa49 = @t49, taa50 = @t50 where taa01 = @t1"
         Try
+            save_failed = False
             Dim oCmd_Copy As New SqlClient.SqlCommand(sSql, oCmd.Connection)
             Dim values() As String = {t1, t2, t3, t4, t5, t6, t7, t8, t9, t10,
                 t11, t12, t13, t14, t15, t16, t17, t18, t19, t20,
@@ -692,6 +707,7 @@ Public Class Form92
             oCmd_Copy.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2381")
+            save_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
@@ -786,6 +802,7 @@ Public Class Form92
                 ' No row was found for this number, including a number whose row was deleted. The
                 ' form is cleared and ToolStripLabel5 is shown. TextBox6 is not reset here; it
                 ' changes only through ComboBox3's selection change.
+                now_number_bill92 = 0
                 TextBox1.Text = ""
                 TextBox8.Text = ""
                 TextBox4.Text = ""
