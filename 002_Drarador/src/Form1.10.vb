@@ -92,12 +92,12 @@ Partial Public Class Form1
                     lo_op()
                     ComboBox4.Text = DataGridView1.Rows(activerowindex1234).Cells("Column1").Value
                     ComboBox4_SelectedIndexChanged(sender, e)
+                    gvisible = 1
                 ElseIf del = 1 Then
                     top1 = e.Y + 55
                     GroupBox4.Text = "حذف - " & DataGridView1.Rows(activerowindex1234).Cells("Column2").Value
                 End If
 
-                gvisible = 1
             Else
                 gvisible = "0"
                 GroupBox1.Visible = False
@@ -106,7 +106,6 @@ Partial Public Class Form1
                 GroupBox4.SendToBack()
 
             End If
-            gvisible = "0"
 
 
             ' The clicked row's database name is kept even when neither box opens.
@@ -152,6 +151,7 @@ Partial Public Class Form1
                         ' here so a bad server or database name is reported before the user query.
                         ' On failure the previous user list stays in ComboBox10.
                         CSUD = "Data Source=" & server_name & ";Integrated Security=SSPI;Initial Catalog= " & a1 & ";;connect timeout = 60"
+                        If oCmd_CSUD IsNot Nothing AndAlso oCmd_CSUD.Connection IsNot Nothing Then oCmd_CSUD.Connection.Close()
                         oCmd_CSUD = New SqlClient.SqlCommand()
                         oCmd_CSUD.Connection = New SqlConnection(CSUD)
                         oCmd_CSUD.CommandTimeout() = 10000
@@ -399,18 +399,22 @@ Partial Public Class Form1
 
 
         Catch ex As Exception
-            insert_table_tag("drarador012")
-            strSQL3 = "select * from drarador012 where taa35 = '0' and taa21 > '0' and taa70 <= @date3 or taa36 = '0' and taa33 <= @date3 "
-            data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
-            data_adapter3.SelectCommand.Parameters.AddWithValue("@date3", date3 & "")
-            data_set3 = New DataSet
-            data_adapter3.Fill(data_set3)
-            kk3 = data_set3.Tables(0).Rows.Count - 1
+            Try
+                insert_table_tag("drarador012")
+                strSQL3 = "select * from drarador012 where taa35 = '0' and taa21 > '0' and taa70 <= @date3 or taa36 = '0' and taa33 <= @date3 "
+                data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@date3", date3 & "")
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
+                kk3 = data_set3.Tables(0).Rows.Count - 1
 
-            If kk3 >= 0 Then
-                Dim k2 As New Form108
-                k2.Show()
-            End If
+                If kk3 >= 0 Then
+                    Dim k2 As New Form108
+                    k2.Show()
+                End If
+            Catch ex2 As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
+            End Try
 
         End Try
     End Sub
