@@ -78,6 +78,8 @@ Partial Public Class Form1
                     strSQL = "Select * from data_base where dba10 ='" & acc_code & "' or dba10 ='" & acc_code1 & "' or dba10 ='" & acc_code2 & "' or dba10 ='" & acc_code3 & "' or dba10 ='" & acc_code4 & "' or dba10 ='" & acc_code5 & "' or dba10 ='" & acc_code6 & "' or dba10 ='" & acc_code7 & "' or dba10 ='" & acc_code8 & "' order by dname"
                 ElseIf c_code = "10" Then
                     strSQL = "Select * from data_base where dba10 ='" & acc_code & "' or dba10 ='" & acc_code1 & "' or dba10 ='" & acc_code2 & "' or dba10 ='" & acc_code3 & "' or dba10 ='" & acc_code4 & "' or dba10 ='" & acc_code5 & "' or dba10 ='" & acc_code6 & "' or dba10 ='" & acc_code7 & "' or dba10 ='" & acc_code8 & "' or dba10 ='" & acc_code9 & "' order by dname"
+                ElseIf c_code = "11" Then
+                    strSQL = "Select * from data_base where dba10 ='" & acc_code & "' or dba10 ='" & acc_code1 & "' or dba10 ='" & acc_code2 & "' or dba10 ='" & acc_code3 & "' or dba10 ='" & acc_code4 & "' or dba10 ='" & acc_code5 & "' or dba10 ='" & acc_code6 & "' or dba10 ='" & acc_code7 & "' or dba10 ='" & acc_code8 & "' or dba10 ='" & acc_code9 & "' or dba10 ='" & acc_code10 & "' order by dname"
                 ElseIf c_code = "12" Then
                     strSQL = "Select * from data_base where dba10 ='" & acc_code & "' or dba10 ='" & acc_code1 & "' or dba10 ='" & acc_code2 & "' or dba10 ='" & acc_code3 & "' or dba10 ='" & acc_code4 & "' or dba10 ='" & acc_code5 & "' or dba10 ='" & acc_code6 & "' or dba10 ='" & acc_code7 & "' or dba10 ='" & acc_code8 & "' or dba10 ='" & acc_code9 & "' or dba10 ='" & acc_code10 & "' or dba10 ='" & acc_code11 & "' order by dname"
                 ElseIf c_code = "13" Then
