@@ -973,7 +973,6 @@ Partial Class Form1
         Me.ButtonItem29.Image = CType(resources.GetObject("ButtonItem29.Image"), System.Drawing.Image)
         Me.ButtonItem29.Name = "ButtonItem29"
         Me.ButtonItem29.PopupAnimation = DevComponents.DotNetBar.ePopupAnimation.SystemDefault
-        Me.ButtonItem29.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.Ctrl2)
         resources.ApplyResources(Me.ButtonItem29, "ButtonItem29")
         '
         'ButtonItem54
@@ -1013,7 +1012,6 @@ Partial Class Form1
         Me.ButtonItem37.Image = CType(resources.GetObject("ButtonItem37.Image"), System.Drawing.Image)
         Me.ButtonItem37.Name = "ButtonItem37"
         Me.ButtonItem37.PopupAnimation = DevComponents.DotNetBar.ePopupAnimation.SystemDefault
-        Me.ButtonItem37.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.Ctrl1)
         resources.ApplyResources(Me.ButtonItem37, "ButtonItem37")
         '
         'ButtonItem0403
