@@ -408,7 +408,8 @@ Partial Public Class Form1
                 data_set76 = New DataSet
                 data_adapter76.Fill(data_set76)
                 kk76 = data_set76.Tables(0).Rows.Count - 1
-                ' dp is assigned only when treetable returns exactly one row for the account.
+                ' dp is taken from treetable only when it returns exactly one row for the account.
+                dp = "0"
                 If kk76 = "0" Then
                     data_row76 = data_set76.Tables(0).Rows(kk76)
                     dp = data_row76.Item("depo")
@@ -427,6 +428,7 @@ Partial Public Class Form1
                     data_adapter76.Fill(data_set76)
                     kk76 = data_set76.Tables(0).Rows.Count - 1
                 Catch ex As Exception
+                    kk76 = -1
                 End Try
                 If kk76 >= "0" Then
                     bd = "0"
