@@ -68,11 +68,10 @@ Partial Public Class Form1
 
 
                 Dim li As String = user_name.Length - 1
-                Dim str2 As String
+                Dim str2 As String = ""
 
                 For i As Integer = 0 To li
-                    str2 = user_name.Substring(i, 1)
-                    If str2 = "@" Then
+                    If user_name.Substring(i, 1) = "@" Then
                         str2 = user_name.Substring(i + 1, li - i)
                         Exit For
                     End If
@@ -186,7 +185,7 @@ Partial Public Class Form1
 
 
                                 Catch ex1 As Exception
-                                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1253")
+                                    MsgBox(ex1.Message, MsgBoxStyle.Exclamation, "DorroRio - A1253")
                                 End Try
 
                                 Exit For
