@@ -17,6 +17,7 @@ Partial Public Class Form1
             data_adapter20.Fill(data_set20)
             kk20 = data_set20.Tables(0).Rows.Count - 1
             Dim uname, upass As String
+            Dim user_found As Boolean = False
             For i = "0" To kk20
                 data_row20 = data_set20.Tables(0).Rows(i)
                 uname = data_row20.Item("uname")
@@ -26,17 +27,19 @@ Partial Public Class Form1
                     delet_data3(data_base_name)
                     delet_record_D("data_base", data_base_name)
                     data_base_name = ""
+                    user_found = True
                     Exit For
-                Else
-                    Label120.Text = "عذراً أنت لا تملك صلاحية لحذف هذا الملف"
-                    GroupBox5.Visible = True
-                    GroupBox5.BringToFront()
-                    GroupBox5.Select()
-                    Button6.Select()
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
                 End If
             Next
+            If Not user_found Then
+                Label120.Text = "عذراً أنت لا تملك صلاحية لحذف هذا الملف"
+                GroupBox5.Visible = True
+                GroupBox5.BringToFront()
+                GroupBox5.Select()
+                Button6.Select()
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1027")
         End Try
