@@ -402,6 +402,8 @@ Partial Public Class Form1
                     k = data_set.Tables(0).Rows.Count - 1
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1182")
+                Finally
+                    oCmd_CSUD.Connection.Close()
                 End Try
                 If k < 0 Then
                     GroupBox7.Visible = False
@@ -594,6 +596,8 @@ Partial Public Class Form1
             If k77 = "0" Then
                 data_row77 = data_set77.Tables(0).Rows(k77)
                 ii2 = data_row77.Item("tot4")
+            Else
+                Exit Sub
             End If
             If ii2 = 100 Then
                 Exit Sub
@@ -607,6 +611,8 @@ Partial Public Class Form1
             If k77 = "0" Then
                 data_row77 = data_set77.Tables(0).Rows(k77)
                 aa1 = data_row77.Item("tot1")
+            Else
+                Exit Sub
             End If
             update_record4("tot_sho", ii2, aa1)
             update_record4("tot_sho", ii2 - 1, aa2)
