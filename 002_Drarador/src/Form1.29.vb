@@ -38,10 +38,12 @@ Partial Public Class Form1
             data_adapter77.Fill(data_set77)
             k77 = data_set77.Tables(0).Rows.Count - 1
             ' k77 is the row count minus one, so this holds only when exactly one row matched.
-            ' With no match or several, curOrder stays 0 and the next query looks for tot4 = 1.
+            ' With no match or several, nothing is moved.
             If k77 = "0" Then
                 data_row77 = data_set77.Tables(0).Rows(k77)
                 curOrder = data_row77.Item("tot4")
+            Else
+                Exit Sub
             End If
             ' tot4 is compared as a quoted text value. For example, curOrder 4 looks up the row at
             ' '5'.
@@ -53,6 +55,8 @@ Partial Public Class Form1
             If k77 = "0" Then
                 data_row77 = data_set77.Tables(0).Rows(k77)
                 nextName = data_row77.Item("tot1")
+            Else
+                Exit Sub
             End If
             ' Each position is passed the other entry's name. With A at 4 and B at 5, position 4
             ' gets B and 5 gets A, so the selected entry moves one step down.
