@@ -149,10 +149,10 @@ Partial Public Class Form1
                             dbname = "Data01"
                             GoTo 44
                         Else
-                            ' Steps backward to the nearest row where txtxt returns "E". Row 0 is
-                            ' never tested: reaching it resets the name to Data01.
+                            ' Steps backward to the nearest row where txtxt returns "E". Passing
+                            ' row 0 without a match resets the name to Data01.
                             For j = 1 To 10000
-                                If kk4 - j > 0 Then
+                                If kk4 - j >= 0 Then
                                     data_row4 = data_set4.Tables(0).Rows(kk4 - j)
                                     dbname = data_row4.Item("usname")
                                     If txtxt(dbname) = "E" Then
