@@ -492,14 +492,11 @@ Partial Public Class Form1
             For i = 0 To kk13
                 data_row13 = data_set13.Tables(0).Rows(i)
                 nn = data_row13("bnumber")
-                ' If the first row's bill45 isn't 1, no group is opened here. The next row with a
-                ' non-empty bnumber then starts a group and is kept, even when it shares that
-                ' bnumber.
+                ' The first row always opens its bnumber's group and is kept, whatever its
+                ' bill45.
                 If i = 0 Then
-                    If data_row13("bill45") = 1 Then
-                        n = nn
-                        bn = 1
-                    End If
+                    n = nn
+                    bn = 1
                 Else
                     If n = nn Then
                         If data_row13("bill45") = 0 And bn = 1 Then
@@ -551,13 +548,15 @@ Partial Public Class Form1
                 OpenFileDialog1.Filter = "Excel files (*.xls)|*.xls"
                 OpenFileDialog1.FilterIndex = 2
 
-                ' If the dialog is cancelled or fails, path stays unset and the Excel read below
-                ' ends in the outer Catch.
+                ' If the dialog is cancelled, nothing is read. If it fails, path stays unset and
+                ' the Excel read below ends in the outer Catch.
                 If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     path = OpenFileDialog1.FileName
                     sse = OpenFileDialog1.SafeFileName.Length
                     'To Remove file name and get path alone.
                     Dim pathOnly As String = path.Substring(0, path.Length - sse - 1)
+                Else
+                    Return
                 End If
 
             Catch ex As Exception
