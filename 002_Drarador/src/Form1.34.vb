@@ -282,8 +282,9 @@ Partial Public Class Form1
                 kk24 = data_set24.Tables(0).Rows.Count - 1
                 If kk24 >= 0 Then
                     data_row24 = data_set24.Tables(0).Rows(kk24)
-                    ' A null in mcom, mname or trem1 throws here. The empty Catch then ends the
-                    ' routine, so the remaining rows and all of drarador37 are left unchanged.
+                    ' A row whose matched item has a null in mcom, mname or trem1 is skipped and
+                    ' keeps its old values.
+                    If IsDBNull(data_row24.Item("mcom")) OrElse IsDBNull(data_row24.Item("mname")) OrElse IsDBNull(data_row24.Item("trem1")) Then Continue For
                     ac02 = data_row24.Item("mcom")
                     ac03 = data_row24.Item("mname")
                     ac04 = data_row24.Item("trem1")
@@ -309,6 +310,7 @@ Partial Public Class Form1
                 kk24 = data_set24.Tables(0).Rows.Count - 1
                 If kk24 >= 0 Then
                     data_row24 = data_set24.Tables(0).Rows(kk24)
+                    If IsDBNull(data_row24.Item("mcom")) OrElse IsDBNull(data_row24.Item("mname")) OrElse IsDBNull(data_row24.Item("trem1")) Then Continue For
                     ac02 = data_row24.Item("mcom")
                     ac03 = data_row24.Item("mname")
                     ac04 = data_row24.Item("trem1")
@@ -399,6 +401,7 @@ Partial Public Class Form1
             For jjf = 0 To kk23
                 data_row23 = data_set23.Tables(0).Rows(jjf)
 
+                If IsDBNull(data_row23.Item("taa18")) OrElse Not IsNumeric(data_row23.Item("taa18")) Then Continue For
                 ac05 = data_row23.Item("taa18")
                 ' The amount in taa18 is treated as gross including 15% VAT. For example, 115.00
                 ' gives a net of 100.00 and VAT of 15.00, and 100.00 gives 86.96 and 13.04. The
