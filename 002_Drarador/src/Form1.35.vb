@@ -52,8 +52,8 @@ Partial Public Class Form1
             ' This request only checks that the vendor site can be reached. The response is
             ' disposed unread. If the request throws, the outer handler swallows the error and no
             ' usage row is written anywhere.
-            Using client As Object = New WebClient()
-                Dim reply As Object = client.OpenRead("http://www.vendor.example")
+            Using client As New WebClient()
+                Dim reply As System.IO.Stream = client.OpenRead("http://www.vendor.example")
                 Using reply
                 End Using
             End Using
