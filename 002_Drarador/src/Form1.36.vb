@@ -8,9 +8,8 @@ Partial Public Class Form1
             ' The bounds are inclusive, so this runs 200001 inserts, each opening and closing its
             ' own connection.
             For i = 0 To 200000
-                ' A failed insert is reported inside insert_record170, and the loop goes on to the
-                ' next row. That can mean one message box per failing row. The handler below only
-                ' sees errors raised outside that inner Try.
+                ' A failed insert is rethrown by insert_record170, which ends the loop. The handler
+                ' below then shows the error once.
                 Call insert_record170("bill2",
                     "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف",
                     "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف", "سامي خالد يوسف",
@@ -85,13 +84,13 @@ Partial Public Class Form1
             oleCom.Parameters.AddWithValue(names(n), If(values(n), String.Empty))
         Next
         Try
-            ' Open sits inside the Try, so a connection failure is shown in a message box and
-            ' Finally still runs. Close on a connection that never opened does nothing.
+            ' Open sits inside the Try, so a connection failure is rethrown and Finally still
+            ' runs. Close on a connection that never opened does nothing.
             oCmd.Connection.Open()
             oleCom.ExecuteNonQuery()
         Catch exp As Exception
-            ' The error is shown and not rethrown, so the caller cannot tell that a row failed.
-            MsgBox(exp.Message, MsgBoxStyle.Exclamation, "DorroRio - A4646")
+            ' The error is rethrown, so the caller can tell that a row failed.
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -178,8 +177,9 @@ Partial Public Class Form1
             TextBox16.Text = "961"
             ComboBox8.Items.Clear()
             ComboBox8.Items.Add("بيروت")
-            ' This branch sets no currency or accounting system, so ComboBox3, ComboBox7 and
-            ' ComboBox6 keep the text from the previous selection.
+            ComboBox3.Text = "ليرة لبنانية"
+            ComboBox7.Text = "LBP"
+            ComboBox6.Text = "النظام المحاسبي السوري"
             RadioButton6.Checked = True
             TextBox25.Text = "15"
             TextBox24.Text = "15"
@@ -272,8 +272,7 @@ Partial Public Class Form1
             ComboBox8.Items.Add("جنوب الباطنة")
             ComboBox3.Text = "ريال عماني"
             ComboBox7.Text = "OMR"
-            ' ComboBox6 is not set here, so it keeps the accounting system of the previous
-            ' selection.
+            ComboBox6.Text = "النظام المحاسبي السعودي"
             RadioButton6.Checked = True
             TextBox25.Text = "5"
             TextBox24.Text = "5"
