@@ -43,9 +43,10 @@ Partial Public Class Form1
             miladi_date = Format(DateTime.Now, "yyyy/MM/dd")
         ElseIf bas84 = "6" Or bas84 = "0" Then
             Hijri_date = Format(DateTime.Now, "yyyy/MM/dd")
+            miladi_date = DateTime.Now.ToString("yyyy/MM/dd", New CultureInfo("en-us"))
         End If
         new_date = Format(DateTime.Now, "yyyy/MM/dd")
-        ' For bas84 values outside the first branch, miladi_date is not refreshed here and the
+        ' For bas84 values outside both branches, miladi_date is not refreshed here and the
         ' label shows whatever it last held.
         Label186.Text = miladi_date
     End Sub
@@ -64,6 +65,7 @@ Partial Public Class Form1
 
             Else
                 Panel3.Visible = True : Panel3.BringToFront()
+                Dim oldImage As Image = PictureBox5.Image
                 Try
                     ' Image.FromFile keeps the file locked until the image is disposed.
                     PictureBox5.Image = Image.FromFile(track_way)
@@ -78,6 +80,7 @@ Partial Public Class Form1
                     data_base_name = DataGridView1.Rows.Item(CInt(Txtidd)).Cells("Column1").Value
                     Call update_record3("basics", track_way)
                 End Try
+                If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox5.Image Then oldImage.Dispose()
             End If
         Catch ex As Exception
         End Try
