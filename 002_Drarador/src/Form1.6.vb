@@ -283,8 +283,10 @@ Partial Public Class Form1
                                 Case 2
                                     retVal = "Windows 8"
                                 Case 3
-                                    retVal = "Windows 10"
+                                    retVal = "Windows 8.1"
                             End Select
+                        Case 10
+                            retVal = "Windows 10"
                     End Select
                 Case Else
                     retVal = "Unknown"
@@ -397,7 +399,11 @@ Partial Public Class Form1
             ' The frame belongs to the video source and is only valid during this event, so a
             ' clone is kept instead of the original.
             Dim bitmap As System.Drawing.Bitmap = CType(eventArgs.Frame.Clone(), Bitmap)
-            PictureBox6.Image = bitmap
+            PictureBox6.BeginInvoke(New Action(Sub()
+                                                   Dim old As Image = PictureBox6.Image
+                                                   PictureBox6.Image = bitmap
+                                                   If old IsNot Nothing Then old.Dispose()
+                                               End Sub))
         Catch ex As Exception
 
         End Try
