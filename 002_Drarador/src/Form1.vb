@@ -201,7 +201,10 @@ Partial Public Class Form1
     ''' should get the new layout. It returns the handle of the previously active layout, or 0 on
     ''' failure, so keep that value if the old layout is to be put back later.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Function ActivateKeyboardLayout(ByVal HKL As Long, ByVal flags As Long) As Long
+        Return ActivateKeyboardLayoutNative(New IntPtr(HKL), CInt(flags)).ToInt64()
+    End Function
+    Private Declare Auto Function ActivateKeyboardLayoutNative Lib "user32" Alias "ActivateKeyboardLayout" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     ''' <summary>
     ''' SHEmptyRecycleBinA is the ANSI entry point, so the Ansi marshalling here must stay paired
     ''' with that alias. pszRootPath is converted through the system code page, and characters it
