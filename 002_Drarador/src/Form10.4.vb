@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class Form10
     Inherits System.Windows.Forms.Form
 
+    Private update_record10_failed As Boolean
+
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
 
         Try
@@ -12,6 +14,7 @@ Partial Public Class Form10
             End If
 
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+            update_record10_failed = False
 
             ' The same trimmed text is written to last_mer for mchek groups 1, 4, 5, 6 and 7, one
             ' statement per group.
@@ -22,8 +25,11 @@ Partial Public Class Form10
             Call update_record10("treetable1", "last_mer", TextBox17.Text.Trim, "mchek", "6")
             Call update_record10("treetable1", "last_mer", TextBox17.Text.Trim, "mchek", "7")
 
-            ' This message appears whenever the five calls return, because update_record10 reports
-            ' its own database errors rather than passing them up.
+            ' This message appears only when none of the five calls reported a database error.
+            ' update_record10 reports its own errors rather than passing them up.
+            If update_record10_failed Then
+                Exit Sub
+            End If
             MsgBox("تم تعديل الكل بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
         Catch ex As Exception
@@ -57,6 +63,7 @@ Partial Public Class Form10
             oCmd.Connection.Open()
             sqlCom.ExecuteNonQuery()
         Catch ex As Exception
+            update_record10_failed = True
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A5407")
         Finally
             oCmd.Connection.Close()
