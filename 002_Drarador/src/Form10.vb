@@ -236,7 +236,8 @@ Partial Public Class Form10
                 RadioButton3.Checked = True
             End If
 
-            ' Empty is replaced by 0 here, before TextBox6 is filled further down.
+            ' Empty is replaced by 0 here; bas654_empty keeps TextBox6's default of 15 further down.
+            Dim bas654_empty As Boolean = (bas654 = "")
             If bas654 = "" Then
                 bas654 = 0
             End If
@@ -284,33 +285,33 @@ Partial Public Class Form10
 
 
             If bas718 = "" Then
-                ' Each text default is converted to a Date using the current culture, and the
-                ' current year is assumed. The four quarters default to 01/01–03/31, 04/01–06/30,
-                ' 07/01–09/30 and 10/01–12/31, each paired with a count box that defaults to 15.
-                DateTimePicker3.Value = "01/01"
+                ' Each default is built as a Date in the current year. The four quarters default
+                ' to 01/01–03/31, 04/01–06/30, 07/01–09/30 and 10/01–12/31, each paired with a
+                ' count box that defaults to 15.
+                DateTimePicker3.Value = New Date(Now.Year, 1, 1)
             Else
                 DateTimePicker3.Value = bas718
             End If
 
             If bas719 = "" Then
-                DateTimePicker4.Value = "03/31"
+                DateTimePicker4.Value = New Date(Now.Year, 3, 31)
             Else
                 DateTimePicker4.Value = bas719
             End If
 
-            If bas654 = "" Then
+            If bas654_empty Then
                 TextBox6.Text = 15
             Else
                 TextBox6.Text = bas654
             End If
 
             If bas721 = "" Then
-                DateTimePicker6.Value = "04/01"
+                DateTimePicker6.Value = New Date(Now.Year, 4, 1)
             Else
                 DateTimePicker6.Value = bas721
             End If
             If bas722 = "" Then
-                DateTimePicker5.Value = "06/30"
+                DateTimePicker5.Value = New Date(Now.Year, 6, 30)
             Else
                 DateTimePicker5.Value = bas722
             End If
@@ -321,12 +322,12 @@ Partial Public Class Form10
             End If
 
             If bas724 = "" Then
-                DateTimePicker8.Value = "07/01"
+                DateTimePicker8.Value = New Date(Now.Year, 7, 1)
             Else
                 DateTimePicker8.Value = bas724
             End If
             If bas725 = "" Then
-                DateTimePicker7.Value = "09/30"
+                DateTimePicker7.Value = New Date(Now.Year, 9, 30)
             Else
                 DateTimePicker7.Value = bas725
             End If
@@ -337,12 +338,12 @@ Partial Public Class Form10
             End If
 
             If bas727 = "" Then
-                DateTimePicker10.Value = "10/01"
+                DateTimePicker10.Value = New Date(Now.Year, 10, 1)
             Else
                 DateTimePicker10.Value = bas727
             End If
             If bas728 = "" Then
-                DateTimePicker9.Value = "12/31"
+                DateTimePicker9.Value = New Date(Now.Year, 12, 31)
             Else
                 DateTimePicker9.Value = bas728
             End If
