@@ -530,7 +530,7 @@ Public Class Form100
         Dim su1 As Decimal
         Dim su2 As Decimal
         Try
-            strSQL21 = "select * from treetable1 where mcom = @t1 and mchek = 1 "
+            strSQL21 = "select * from treetable1 where mcom = @t1 and (mchek = 1 or mchek = 4 or mchek = 5) "
             data_adapter21 = New SqlDataAdapter(strSQL21, CSUD)
             data_adapter21.SelectCommand.Parameters.AddWithValue("@t1", t1)
             data_set21 = New DataSet
