@@ -38,6 +38,7 @@ Partial Public Class Form101
             ' Advanced once per voucher, not per line, so all lines of this voucher carry the same
             ' cardenal; the edit branch passes car instead and leaves cardenal unchanged.
             cardenal += 1
+            Insert_record69("history", orderz, namz, numz, emz, dnz, sdz, namze, kind_m, "", "")
             For i = 0 To lin
                 ' Account and counter-account names go through Modify_table three times here and
                 ' in both loops of the edit branch; all of these places must keep the same chain,
@@ -88,13 +89,19 @@ Partial Public Class Form101
                 ' Every old row for old_number is removed before re-inserting, so the edited
                 ' voucher keeps its number; the ledgers are keyed by the plain number while
                 ' "bond4" uses Modify_num, matching how the rows were written.
-                delet_record(name2, "bnumber", old_number, "يومية")
-                delet_record(acc_name, "bnumber", old_number, "يومية")
-                delet_record("bond4", "bnumber", Modify_num(old_number), "يومية")
+                If Not (delet_record(name2, "bnumber", old_number, "يومية") AndAlso
+                        delet_record(acc_name, "bnumber", old_number, "يومية") AndAlso
+                        delet_record("bond4", "bnumber", Modify_num(old_number), "يومية")) Then
+                    ProgressBar1.Visible = False
+                    Exit Sub
+                End If
             Next
             ' Daily rows are removed once, outside the loop, because the key covers the whole
             ' voucher rather than one account.
-            delet_record1("daily", "bkind", "يومية " & (old_number))
+            If Not delet_record1("daily", "bkind", "يومية " & (old_number)) Then
+                ProgressBar1.Visible = False
+                Exit Sub
+            End If
             ProgressBar1.Value = 80
             'إعادة إدخال القيد
             For i = 0 To lin
@@ -331,7 +338,7 @@ Partial Public Class Form101
     End Sub
 
     Private Sub Button14_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Leave
-        Label46_MouseMove(sender, Nothing)
+        Label29_MouseMove(sender, Nothing)
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
