@@ -62,7 +62,7 @@ Partial Public Class Form101
             For Each oField In m_FieldInfos
                 sSelectClause &= "," & oField.DbName
                 If oField.DbName <> oField.DisplayName Then
-                    sSelectClause &= "as [" & oField.DisplayName & "]"
+                    sSelectClause &= " as [" & oField.DisplayName & "]"
                 End If
             Next
 
@@ -71,6 +71,7 @@ Partial Public Class Form101
             ' Issue command and fill the Display Form (ie this one)
             sCommand = sSelectClause & " " & m_FromClause & " " & m_JoinClause & " " & m_GroupBy & " " & m_OrderBy
             oConnection.Open()
+            oConnection.Close()
             data_adapter = New SqlDataAdapter(sCommand, m_ConnectString)
             data_set = New DataSet
             data_adapter.Fill(data_set)
@@ -120,6 +121,7 @@ Partial Public Class Form101
                 Dim da As New SqlClient.SqlDataAdapter(query, CSUD)
                 Dim Conn As New SqlClient.SqlConnection(CSUD)
                 Conn.Open()
+                Conn.Close()
                 ds = New DataSet
                 da.Fill(ds)
                 Dim updat As Integer = ds.Tables(0).Rows.Count - 1
@@ -218,7 +220,7 @@ Partial Public Class Form101
             For Each oField In m_FieldInfos
                 sSelectClause2 &= "," & oField.DbName
                 If oField.DbName <> oField.DisplayName Then
-                    sSelectClause2 &= "as [" & oField.DisplayName & "]"
+                    sSelectClause2 &= " as [" & oField.DisplayName & "]"
                 End If
             Next
 
@@ -228,6 +230,7 @@ Partial Public Class Form101
             sCommand = sSelectClause2 & " " & m_FromClause & " " & m_JoinClause & " " & m_GroupBy & " " & m_OrderBy
             Dim oConnection2 As New SqlConnection(m_ConnectString)
             oConnection2.Open()
+            oConnection2.Close()
             oDataAdapter = New SqlDataAdapter(sCommand, m_ConnectString)
             oDataAdapter.Fill(ds1)
 
