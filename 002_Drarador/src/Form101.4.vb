@@ -54,7 +54,7 @@ Partial Public Class Form101
             sFieldList = sFieldList & "," & uFieldInfo.DbName
 
             If uFieldInfo.DbName <> uFieldInfo.DisplayName Then
-                sFieldList = sFieldList & "as [" & uFieldInfo.DisplayName & "]"
+                sFieldList = sFieldList & " as [" & uFieldInfo.DisplayName & "]"
             End If
         Next
 
@@ -72,6 +72,7 @@ Partial Public Class Form101
         data_set = New DataSet()
 
         data_adapter.Fill(data_set)
+        objConnection.Close()
 
 
         ' A single select fills exactly one table, so Tables(0) is this voucher's result.
@@ -110,8 +111,8 @@ Partial Public Class Form101
         End If
 
         ' The voucher is shown only when the user's rank is at least the brank bound just above
-        ' from the first row. Otherwise the grid, lists, totals and balance labels keep the
-        ' previous voucher, though TextBox1 already shows the new number.
+        ' from the first row. Otherwise the grid, lists, totals and balance labels are emptied
+        ' and the edit controls disabled.
         If urank >= DomainUpDown1.Text Then
 
             DisplayResults()
@@ -298,8 +299,32 @@ Partial Public Class Form101
             End If
 
 
+        Else
+            clear_voucher()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' A voucher above the user's rank: its number stays in TextBox1, the grid, lists and totals
+    ''' are emptied and the edit, delete and print controls disabled.
+    ''' </summary>
+    Private Sub clear_voucher()
+        DataGrid1.DataSource = data_set.Tables(0).Clone()
+        ListBox4.Items.Clear()
+        ListBox5.Items.Clear()
+        lin = -1
+        Label9.Text = "00.00"
+        Label10.Text = "00.00"
+        Label11.Text = "00.00"
+        Label12.Text = "00.00"
+        Label24.Enabled = False
+        MenuItem2.Enabled = False
+        Label25.Enabled = False
+        MenuItem4.Enabled = False
+        Label48.Enabled = False
+        MenuItem8.Enabled = False
+        Me.Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
@@ -367,7 +392,7 @@ Partial Public Class Form101
             sFieldList = sFieldList & "," & uFieldInfo.DbName
 
             If uFieldInfo.DbName <> uFieldInfo.DisplayName Then
-                sFieldList = sFieldList & "as [" & uFieldInfo.DisplayName & "]"
+                sFieldList = sFieldList & " as [" & uFieldInfo.DisplayName & "]"
             End If
         Next
 
@@ -384,6 +409,7 @@ Partial Public Class Form101
         data_set = New DataSet()
 
         data_adapter.Fill(data_set)
+        objConnection.Close()
 
         data_table = data_set.Tables(0)
 
@@ -581,6 +607,8 @@ Partial Public Class Form101
                 MenuItem7.Enabled = False
             End If
 
+        Else
+            clear_voucher()
         End If
     End Sub
 
@@ -655,6 +683,10 @@ Partial Public Class Form101
         MenuItem5.Enabled = True
         MenuItem7.Enabled = False
         MenuItem8.Enabled = True
+        Label13.Enabled = True
+        Label14.Enabled = True
+        Label15.Enabled = True
+        Label16.Enabled = True
         If k = s Then
             Label13.Enabled = False
             Label15.Enabled = False
@@ -676,7 +708,7 @@ Partial Public Class Form101
             sFieldList = sFieldList & "," & uFieldInfo.DbName
 
             If uFieldInfo.DbName <> uFieldInfo.DisplayName Then
-                sFieldList = sFieldList & "as [" & uFieldInfo.DisplayName & "]"
+                sFieldList = sFieldList & " as [" & uFieldInfo.DisplayName & "]"
             End If
         Next
 
@@ -695,6 +727,7 @@ Partial Public Class Form101
         data_set = New DataSet()
 
         data_adapter.Fill(data_set)
+        objConnection.Close()
 
 
         data_table = data_set.Tables(0)
@@ -879,6 +912,8 @@ Partial Public Class Form101
                 MenuItem5.Enabled = False
                 MenuItem7.Enabled = False
             End If
+        Else
+            clear_voucher()
         End If
 
     End Sub
