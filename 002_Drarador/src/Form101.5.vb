@@ -41,7 +41,7 @@ Partial Public Class Form101
         For Each fld_info As FieldInfo In m_FieldInfos
             str_select = str_select & "," & fld_info.DbName
             If fld_info.DbName <> fld_info.DisplayName Then _
-                str_select = str_select & "as [" & fld_info.DisplayName & "]"
+                str_select = str_select & " as [" & fld_info.DisplayName & "]"
         Next fld_info
         str_select = "select " & str_select.Substring(1)
 
@@ -57,6 +57,7 @@ Partial Public Class Form101
         data_adapter = New SqlDataAdapter(strSQL, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        dbconnection.Close()
 
         data_table = data_set.Tables(0)
 
@@ -86,8 +87,8 @@ Partial Public Class Form101
         End If
 
         ' The rank comes from the first row's brank through the binding above. The string is
-        ' converted to a number for the comparison. If the user's rank is lower, nothing is shown
-        ' and no totals change.
+        ' converted to a number for the comparison. If the user's rank is lower, clear_voucher
+        ' empties the grid and totals.
         If urank >= DomainUpDown1.Text Then
             DisplayResults()
 
@@ -228,7 +229,7 @@ Partial Public Class Form101
             End If
         Else
 
-            Exit Sub
+            clear_voucher()
         End If
     End Sub
 
@@ -262,7 +263,7 @@ Partial Public Class Form101
         For Each fld_info As FieldInfo In m_FieldInfos
             str_select = str_select & "," & fld_info.DbName
             If fld_info.DbName <> fld_info.DisplayName Then _
-                str_select = str_select & "as [" & fld_info.DisplayName & "]"
+                str_select = str_select & " as [" & fld_info.DisplayName & "]"
         Next fld_info
         str_select = "select " & str_select.Substring(1)
 
@@ -278,6 +279,7 @@ Partial Public Class Form101
         data_adapter = New SqlDataAdapter(strSQL, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        dbconnection.Close()
 
         data_table = data_set.Tables(0)
 
@@ -425,7 +427,7 @@ Partial Public Class Form101
             End If
         Else
 
-            Exit Sub
+            clear_voucher()
         End If
     End Sub
 
@@ -441,7 +443,7 @@ Partial Public Class Form101
         For Each fld_info As FieldInfo In m_FieldInfos
             str_select = str_select & "," & fld_info.DbName
             If fld_info.DbName <> fld_info.DisplayName Then _
-                str_select = str_select & "as [" & fld_info.DisplayName & "]"
+                str_select = str_select & " as [" & fld_info.DisplayName & "]"
         Next fld_info
         str_select = "select " & str_select.Substring(1)
 
@@ -458,6 +460,7 @@ Partial Public Class Form101
 
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        dbconnection.Close()
 
         DisplayResults()
 
