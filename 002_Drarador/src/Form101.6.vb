@@ -413,36 +413,36 @@ Partial Public Class Form101
     End Sub
 
     Private Sub Label20_MouseMove(sender As Object, e As MouseEventArgs) Handles Label20.MouseMove
-        Label20.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
+        If Label20.Font.Style <> (FontStyle.Underline Or FontStyle.Bold) Then Label20.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
     End Sub
 
     Private Sub Label24_MouseMove(sender As Object, e As MouseEventArgs) Handles Label24.MouseMove
-        Label24.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
+        If Label24.Font.Style <> (FontStyle.Underline Or FontStyle.Bold) Then Label24.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
     End Sub
 
     Private Sub Label21_MouseMove(sender As Object, e As MouseEventArgs) Handles Label21.MouseMove
-        Label20.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label24.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label25.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label26.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        If Label20.Font.Style <> FontStyle.Bold Then Label20.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        If Label24.Font.Style <> FontStyle.Bold Then Label24.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        If Label25.Font.Style <> FontStyle.Bold Then Label25.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        If Label26.Font.Style <> FontStyle.Bold Then Label26.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
 
-        Label27.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label48.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        If Label27.Font.Style <> FontStyle.Bold Then Label27.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        If Label48.Font.Style <> FontStyle.Bold Then Label48.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
     End Sub
 
     Private Sub Label25_MouseMove(sender As Object, e As MouseEventArgs) Handles Label25.MouseMove
-        Label25.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
+        If Label25.Font.Style <> (FontStyle.Underline Or FontStyle.Bold) Then Label25.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
     End Sub
 
     Private Sub Label48_MouseMove(sender As Object, e As MouseEventArgs) Handles Label48.MouseMove
-        Label48.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
+        If Label48.Font.Style <> (FontStyle.Underline Or FontStyle.Bold) Then Label48.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
     End Sub
     Private Sub Label26_MouseMove(sender As Object, e As MouseEventArgs) Handles Label26.MouseMove
-        Label26.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
+        If Label26.Font.Style <> (FontStyle.Underline Or FontStyle.Bold) Then Label26.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
     End Sub
 
     Private Sub Label27_MouseMove(sender As Object, e As MouseEventArgs) Handles Label27.MouseMove
-        Label27.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
+        If Label27.Font.Style <> (FontStyle.Underline Or FontStyle.Bold) Then Label27.Font = New Font("Traditional Arabic", 14, FontStyle.Underline Or FontStyle.Bold)
     End Sub
     Private Sub Label27_Click(sender As Object, e As EventArgs) Handles Label27.Click
         If xxxl = 1 And k = h + 1 And lin > -1 Then
@@ -564,10 +564,8 @@ Partial Public Class Form101
                 bc = bc + Val(data_row1("credit"))
             Next
             balance1 = (bd - bc)
-            If balance1 > 0 Then
+            If balance1 <> 0 Then
                 balance1 = Strings.Format(CDec(balance1), count)
-            Else
-                balance1 = 0
             End If
 
             If balance1 > 0 Then
@@ -586,7 +584,7 @@ Partial Public Class Form101
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            If kk2 > 0 Then
+            If kk2 >= 0 Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
                 gdep = data_row2("depo")
                 gkin = data_row2("credeb")
