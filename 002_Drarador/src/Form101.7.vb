@@ -70,7 +70,6 @@ Partial Public Class Form101
         emz = Label78.Text
         dnz = date1
         sdz = new_date
-        Insert_record69("history", orderz, namz, numz, emz, dnz, sdz, namze, kind_m, "", "")
         '------------------------------------
         '==============
         ListBox9.Items.Clear()
@@ -96,7 +95,12 @@ Partial Public Class Form101
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1716")
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
+            Do While ListBox9.Items.Count < 2 * (i + 1)
+                ListBox9.Items.Add(0)
+            Loop
         Next
         '===============
         ProgressBar1.Value = 60
@@ -126,7 +130,7 @@ Partial Public Class Form101
                 k1 = ListBox9.Items(2 * i)
                 ProgressBar1.Value = 75
                 If k1 = 0 Then
-                    Exit For
+                    Continue For
                 End If
                 Label63.Text = "تجاهل وإضافة"
                 If ListBox9.Items(2 * i + 1) = 1 Then
@@ -175,6 +179,8 @@ Partial Public Class Form101
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1969")
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
         Next
 
@@ -228,6 +234,7 @@ Partial Public Class Form101
         End If
         '===============
 10:
+        Insert_record69("history", orderz, namz, numz, emz, dnz, sdz, namze, kind_m, "", "")
         Label7.Text = DateTimePicker1.Value
 
         ProgressBar1.Value = 50
