@@ -48,7 +48,7 @@ Partial Public Class Form101
 
     End Sub
 
-    Sub delet_record(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String)
+    Function delet_record(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String) As Boolean
         Dim strale As String = "delete from " & table_name & " where " & t1 & " = @t2 and bkind= @t3"
         Dim s_cmd3 As New SqlClient.SqlCommand(strale, oCmd.Connection)
         s_cmd3.Parameters.AddWithValue("@t2", If(t2, ""))
@@ -58,15 +58,16 @@ Partial Public Class Form101
             oCmd.Connection.Open()
             'delete  record from delete server
             s_cmd3.ExecuteNonQuery()
+            Return True
         Catch err As Exception
             MsgBox(err.Message, MsgBoxStyle.Exclamation, "Drarador 05")
         Finally
             'close the connection
             oCmd.Connection.Close()
         End Try
-    End Sub
+    End Function
 
-    Sub delet_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
+    Function delet_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String) As Boolean
         Dim strale As String = "delete from " & table_name & " where " & t1 & " = @t2"
         Dim s_cmd3 As New SqlClient.SqlCommand(strale, oCmd.Connection)
         s_cmd3.Parameters.AddWithValue("@t2", If(t2, ""))
@@ -75,13 +76,14 @@ Partial Public Class Form101
             oCmd.Connection.Open()
             'delete  record from delete server
             s_cmd3.ExecuteNonQuery()
+            Return True
         Catch err As Exception
             MsgBox(err.Message, MsgBoxStyle.Exclamation, "Drarador 05")
         Finally
             'close the connection
             oCmd.Connection.Close()
         End Try
-    End Sub
+    End Function
     Sub delet_record2(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String)
         Dim strale As String = "delete from " & table_name & " where " & t1 & " = @t2 and bkind = @t3 and acount = @t4"
         Dim s_cmd3 As New SqlClient.SqlCommand(strale, oCmd.Connection)
@@ -153,8 +155,12 @@ Partial Public Class Form101
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
-
+            Do While ListBox9.Items.Count < 2 * (i + 1)
+                ListBox9.Items.Add(0)
+            Loop
         Next
 
         For i = 0 To lin
@@ -180,7 +186,7 @@ Partial Public Class Form101
                 c1 = d1 - crd
                 s6 = ListBox9.Items.Item(2 * i)
                 If s6 = 0 Then
-                    Exit For
+                    Continue For
                 End If
                 ProgressBar1.Value = 75
                 Label63.Text = "تجاهل وتعديل"
@@ -231,6 +237,8 @@ Partial Public Class Form101
             Catch ex As Exception
 Lisa:
                 MessageBox.Show(ex.Message)
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
         Next
 
@@ -295,12 +303,17 @@ Lisa:
             nal = Modify_table(old_name)
             nal = modify_table(nal)
             nal = modify_table(nal)
-            delet_record(nal, "bnumber", old_number, "يومية")
-            delet_record(name1, "bnumber", old_number, "يومية")
-            delet_record("bond4", "bnumber", modify_num(old_number), "يومية")
-
+            If Not (delet_record(nal, "bnumber", old_number, "يومية") AndAlso
+                    delet_record(name1, "bnumber", old_number, "يومية") AndAlso
+                    delet_record("bond4", "bnumber", modify_num(old_number), "يومية")) Then
+                ProgressBar1.Visible = False
+                Exit Sub
+            End If
         Next
-        delet_record1("daily", "bkind", "يومية " & old_number)
+        If Not delet_record1("daily", "bkind", "يومية " & old_number) Then
+            ProgressBar1.Visible = False
+            Exit Sub
+        End If
 
 
         ProgressBar1.Value = 80
