@@ -58,8 +58,9 @@ Partial Public Class Form101
             Dim string2 = "select * from bond4 where bnumber = @bnumber"
             Dim g As Integer
             Dim s As Integer
-            Dim conx2 As New SqlConnection(CSUD)
-            conx2.Open()
+            Using conx2 As New SqlConnection(CSUD)
+                conx2.Open()
+            End Using
             Dim dater2 As New SqlDataAdapter(string2, CSUD)
             dater2.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(TextBox1.Text))
             rscoll = New DataSet
@@ -67,6 +68,7 @@ Partial Public Class Form101
             g = rscoll.Tables(0).Rows.Count - 1
             ListBox7.Items.Clear()
             ListBox8.Items.Clear()
+            If g < 0 Then Exit Sub
             Dim f2 As String
             Dim s2 As String
             Dim acount2 As String
@@ -496,7 +498,7 @@ Partial Public Class Form101
                     selection_clause &= "," & field_info.DbName
 
                     If field_info.DbName <> field_info.DisplayName Then
-                        selection_clause &= "as [" & field_info.DisplayName & "]"
+                        selection_clause &= " as [" & field_info.DisplayName & "]"
                     End If
                 Next
 
@@ -520,6 +522,7 @@ Partial Public Class Form101
                 data_set = New DataSet  'Fill the dataset 
 
                 data_adapter.Fill(data_set)
+                cn.Close()
 
 
                 DisplayResults()    'display results 
@@ -545,6 +548,7 @@ Partial Public Class Form101
                 data_adapter2 = New SqlDataAdapter(table_name, CSUD)
                 data_set2 = New DataSet
                 data_adapter2.Fill(data_set2)
+                cn1.Close()
                 Dim p As Integer
                 p = data_set2.Tables(0).Rows.Count - 1
                 bd = 0
@@ -576,7 +580,7 @@ Partial Public Class Form101
                 For Each field_info As FieldInfo In m_FieldInfos
                     selection_clause &= "," & field_info.DbName
                     If field_info.DbName <> field_info.DisplayName Then
-                        selection_clause &= "as [" & field_info.DisplayName & "]"
+                        selection_clause &= " as [" & field_info.DisplayName & "]"
                     End If
                 Next
 
@@ -590,6 +594,7 @@ Partial Public Class Form101
                 cn2.Open()
                 Dim data_adapter1 As SqlDataAdapter = New SqlDataAdapter(strSQL, m_ConnectString)
                 data_adapter1.Fill(data_set1)
+                cn2.Close()
                 DisplayResults()
                 DataGrid1.DataSource = data_set1.Tables(0)
                 Dim data_table1 As DataTable
