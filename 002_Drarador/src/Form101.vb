@@ -128,8 +128,8 @@ Partial Public Class Form101
 
     ''' <summary>
     ''' Declare statements are implicitly Shared, so every instance of the form uses this one user32
-    ''' entry point. It switches the active input keyboard layout through Windows. In VB.NET, Long
-    ''' is 64 bits, so changing these parameter types changes how values are marshalled to user32.
+    ''' entry point. It switches the active input keyboard layout through Windows. HKL and the result
+    ''' are handles (pointer-sized IntPtr) and flags is a 32-bit Integer, as user32 declares them.
     ''' </summary>
-    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 End Class
