@@ -87,13 +87,14 @@ Partial Public Class Form103
                                         ' The first part goes on mow_data1_row itself and each
                                         ' further part on the next row. Rows.Add(kk3) adds one row
                                         ' per part beyond the first. mow_data1_row1 tracks the
-                                        ' part lines, and mow_data1_row does not move here.
+                                        ' part lines, and mow_data1_row follows it to the last one.
                                         If dip = 0 Then
                                             mow_data1_row1 = mow_data1_row + dip
-                                            DataGridView1.Rows.Add(kk3)
+                                            If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
                                         End If
+                                        mow_data1_row = mow_data1_row1
                                         strsql14 = "select * from treetable1 where mname = @mname"
                                         data_adapter14 = New SqlDataAdapter(strsql14, CSUD)
                                         data_adapter14.SelectCommand.Parameters.AddWithValue("@mname", disc1)
@@ -196,14 +197,16 @@ Partial Public Class Form103
                                                     ' The rate digits become a divisor: "5" gives "1.05"
                                                     ' and "15" gives "1.15". A price of 115 at 15 then
                                                     ' becomes 115 / 1.15 = 100 in Column7. A rate of
-                                                    ' three or more characters sets nothing, and v1per1
-                                                    ' keeps its value from the previous line.
+                                                    ' three or more characters, such as "2.5", gives
+                                                    ' 1 + 2.5 / 100 = 1.025.
                                                     If Pvat = "0" Then
                                                         v1per1 = 1
                                                     ElseIf Pvat.Length = 1 Then
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + CDec(Pvat) / 100
                                                     End If
                                                     d_price_i1 = (d_price / v1per1)
                                                     d_price_i1 = CDbl(Format(d_price_i1, countn))
@@ -330,6 +333,8 @@ Partial Public Class Form103
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + CDec(Pvat) / 100
                                             End If
                                             d_price_i1 = (d_price / v1per1)
                                             d_price_i1 = CDbl(Format(d_price_i1, countn))
@@ -546,15 +551,15 @@ Partial Public Class Form103
                                         Dim prc1 As Decimal = data_row3("taa08")
 
                                         If dip = 0 Then
-                                            ' Here the first part starts one row past the previous
-                                            ' value of mow_data1_row1, not at mow_data1_row. A row
-                                            ' is added for every part, the first included.
-                                            mow_data1_row1 = mow_data1_row1 + (dip + 1)
-                                            DataGridView1.Rows.Add(kk3)
+                                            ' Here too the first part goes on mow_data1_row itself
+                                            ' and each further part on the next row. Rows.Add(kk3)
+                                            ' adds one row per part beyond the first.
+                                            mow_data1_row1 = mow_data1_row + dip
+                                            If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
-                                            DataGridView1.Rows.Add(kk3)
                                         End If
+                                        mow_data1_row = mow_data1_row1
                                         strsql14 = "select * from treetable1 where mname = @mname"
                                         data_adapter14 = New SqlDataAdapter(strsql14, CSUD)
                                         data_adapter14.SelectCommand.Parameters.AddWithValue("@mname", disc1)
@@ -637,6 +642,8 @@ Partial Public Class Form103
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + CDec(Pvat) / 100
                                                     End If
                                                     d_price_i1 = (d_price / v1per1)
                                                     d_price_i1 = CDbl(Format(d_price_i1, countn))
@@ -732,6 +739,8 @@ Partial Public Class Form103
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + CDec(Pvat) / 100
                                             End If
                                             d_price_i1 = (d_price / v1per1)
                                             d_price_i1 = CDbl(Format(d_price_i1, countn))
