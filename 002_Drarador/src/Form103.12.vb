@@ -324,8 +324,8 @@ Partial Public Class Form103
 
             For c = "0" To 1000
                 With DataGridView1
-                    vv1 = .Rows(c).Cells(0).Value
-                    vv2 = .Rows(c).Cells(1).Value
+                    vv1 = .Rows(c).Cells(0).Value & ""
+                    vv2 = .Rows(c).Cells(1).Value & ""
                 End With
                 If vv1.Trim <> "" Or vv2.Trim <> "" Then
                     cr12 = cr12 + 1
