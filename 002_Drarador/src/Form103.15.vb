@@ -257,9 +257,8 @@ Partial Public Class Form103
             kk20 = data_set20.Tables(0).Rows.Count - 1
             If kk20 < 0 Then
                 ' The last row of this ordering supplies the number. The next number therefore
-                ' follows the greatest mklfa4 among rows with mklfa3 = '1', not the greatest
-                ' mklfa1.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                ' follows the greatest mklfa1 among rows with mklfa3 = '1'.
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa1"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -297,9 +296,10 @@ Partial Public Class Form103
                 data_adapter20.Fill(data_set20)
                 kk20 = data_set20.Tables(0).Rows.Count - 1
 
-                ' ComboBox19 is cleared before refilling. Both lists receive mklfa2 values in
+                ' Both lists are cleared before refilling. Both lists receive mklfa2 values in
                 ' mklfa2 order.
                 ComboBox19.Items.Clear()
+                ComboBox20.Items.Clear()
                 ' i is the class-level field, and the string "0" converts to 0.
                 For i = "0" To kk20
                     data_row20 = data_set20.Tables(0).Rows(i)
