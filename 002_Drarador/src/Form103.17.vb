@@ -126,18 +126,13 @@ Partial Public Class Form103
                                     End If
                                 Else
                                     ' VAT is taken out of the tax-inclusive price in Column44. A
-                                    ' rate of "5" gives v1per1 1.05 and "15" gives 1.15. Only one-
-                                    ' or two-digit rates set v1per1; other lengths keep the value
-                                    ' it already holds.
+                                    ' rate of "5" gives v1per1 1.05 and "15" gives 1.15. Any other
+                                    ' rate is turned into the divisor the same way.
                                     Pvat = Val(DataGridView1.Rows(v).Cells("Column29").Value)
                                     If Pvat = "0" Then
                                         v1per1 = 1
                                     Else
-                                        If Pvat.Length = 1 Then
-                                            v1per1 = CDec("1.0" & Pvat)
-                                        ElseIf Pvat.Length = 2 Then
-                                            v1per1 = CDec("1." & Pvat)
-                                        End If
+                                        v1per1 = 1 + CDec(Pvat) / 100
                                     End If
                                     'إذا كان (1) - طبيعي - يتم حساب الضريبة على الكمية والسعر بدون خصم 
                                     '(2) - هدايا - لا يتم احتساب اي ضريبة  
