@@ -6,6 +6,7 @@ Partial Public Class Form103
     Dim doo_103 As Integer
     Dim per_point1 As Decimal
     Dim tut_01 As Integer
+    Dim tut_on As Boolean
     Dim text_41 As Integer
 
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
@@ -13,14 +14,16 @@ Partial Public Class Form103
 
     Private Sub Tut()
         Dim A18 As Decimal
+        ' Setting control text below raises TextChanged; while tut_01 is 2 a nested call
+        ' returns at once instead of recalculating again. Outside a run (tut_on), as after
+        ' Refdata set tut_01 to 2, the call only clears it.
+        If tut_01 = 2 Then
+            If Not tut_on Then tut_01 = 1
+            Exit Sub
+        End If
         Try
-            ' Setting control text below raises TextChanged; while tut_01 is 2 a nested call
-            ' returns at once instead of recalculating again.
-            If tut_01 = 2 Then
-                Exit Sub
-            End If
-
             tut_01 = 2
+            tut_on = True
 
             If RadioButton1.Checked = True Then
                 A18 = Val(TextBox40.Text.Trim()) + Val(TextBox6.Text)
@@ -121,6 +124,7 @@ Partial Public Class Form103
         Finally
             ' This runs even after an error, so the guard never stays set.
             tut_01 = 1
+            tut_on = False
         End Try
     End Sub
 
