@@ -445,9 +445,9 @@ Partial Public Class Form103
                     If unit1 = t4 Then
                         d_price = cost
                     ElseIf unit2 = t4 Then
-                        d_price = cost * m_sub1
+                        d_price = cost
                     ElseIf unit3 = t4 Then
-                        d_price = cost * m_sub2
+                        d_price = cost
                     End If
 
                 ElseIf t3 = "آخر شراء" Or t3 = "Last purchase" Then
