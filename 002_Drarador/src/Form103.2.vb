@@ -125,7 +125,7 @@ Partial Public Class Form103
             If t1 <= 99999 And t1 > 9999 Then x1 = "000" & t1
             If t1 <= 999999 And t1 > 99999 Then x1 = "00" & t1
             If t1 <= 9999999 And t1 > 999999 Then x1 = "0" & t1
-            If t1 <> 99999999 And t1 > 9999999 Then x1 = t1
+            If t1 > 9999999 Then x1 = t1
             Return x1
         Catch ex As Exception
             MsgBox(ex.Message, 48, "Nova Systems - A5410")
@@ -152,7 +152,7 @@ Partial Public Class Form103
         End Try
     End Sub
     Private Sub TextBox44_Leave(sender As Object, e As EventArgs) Handles TextBox44.Leave
-        If ListView7.View = -1 Then
+        If ListView7.Visible = True Then
             ListView7.Select()
             ListView7.Focus()
         End If
@@ -247,7 +247,7 @@ Partial Public Class Form103
                             item.SubItems.Add(data_row3("acount"))
                         Next
                     End If
-                    strSQL3 = "select * from billt1 where bill65 like '%' + @cra + '%' and bill45 = '1' or bill65 like '%' + @cra + '%' and bill45 = '1' order by bdate DESC"
+                    strSQL3 = "select * from billt1 where bill64 like '%' + @cra + '%' and bill45 = '1' or bill65 like '%' + @cra + '%' and bill45 = '1' order by bdate DESC"
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                     data_adapter3.SelectCommand.Parameters.AddWithValue("@cra", cra)
                     data_set3 = New DataSet
