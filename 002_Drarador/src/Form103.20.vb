@@ -373,9 +373,11 @@ Partial Public Class Form103
                     data_row34 = data_set34.Tables(0).Rows(da34)
                     ' In this branch the price comes from lsel, not lpay.
                     pmony2 = (data_row34.Item("lsel"))
+                Else
+                    pmony2 = "0"
                 End If
-                ' pmony2 is a form field, so a value left by an earlier call stays when no row is
-                ' found. Only an empty string is reset to 0.
+                ' pmony2 is a form field, so it is set to 0 when no row is found. An empty
+                ' string is also reset to 0.
                 If pmony2 = "" Then
                     pmony2 = "0"
                 End If
