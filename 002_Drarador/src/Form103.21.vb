@@ -74,6 +74,7 @@ Partial Public Class Form103
                 '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
                 TextBox23.Text = TextBox7.Text
                 Label99.Text = TextBox17.Text
+                TextBox16.Text = "0"
                 Label102.Text = (TextBox17.Text - TextBox16.Text)
                 Button6.Text = "إضافة"
                 first_update = 2
@@ -123,7 +124,7 @@ Partial Public Class Form103
                 depk = CStr("1")
             Else
                 '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-                If ComboBox1.Text = "نقدي" And TextBox2.Text.Trim <> "" Then
+                If ComboBox1.Text = "نقدي" And TextBox2.Text.Trim <> "" Or ComboBox1.Text = "Cash" And TextBox2.Text.Trim <> "" Then
                     MsgBox("عذراً لايمكن حفظ فاتورة على دفعتين لزبون معلوم ", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                 ElseIf ComboBox1.Text = "آجل" And TextBox2.Text.Trim <> "" Or ComboBox1.Text = "Credit" And TextBox2.Text.Trim <> "" Then
                     '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
@@ -200,6 +201,7 @@ Partial Public Class Form103
             '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
             '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation, "DorroRio")
         End Try
     End Sub
 
@@ -388,8 +390,9 @@ Partial Public Class Form103
 
     Private Sub ToolStripMenuItem16_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem16.Click
         uu = DataGridView1.CurrentRow.Index
-        ' Inserts below the current row. This throws when the current row is the new-row
-        ' placeholder, since no row may follow it.
+        ' Inserts below the current row. The new-row placeholder is skipped, since no row may
+        ' follow it.
+        If DataGridView1.CurrentRow.IsNewRow Then Exit Sub
         DataGridView1.Rows.Insert(uu + 1)
         Call Coloring_rows_DataGridView(Me.DataGridView1)
         Call AutoNumberDataGridRows(Me.DataGridView1)
@@ -397,7 +400,8 @@ Partial Public Class Form103
 
     Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem17.Click
         uu = DataGridView1.CurrentRow.Index
-        ' Removing the uncommitted new row throws.
+        ' The uncommitted new row cannot be removed, so it is skipped.
+        If DataGridView1.CurrentRow.IsNewRow Then Exit Sub
         DataGridView1.Rows.RemoveAt(uu)
         Call Coloring_rows_DataGridView(Me.DataGridView1)
         Call AutoNumberDataGridRows(Me.DataGridView1)
