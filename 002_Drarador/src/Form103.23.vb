@@ -251,7 +251,7 @@ Partial Public Class Form103
                         Lmt1 = data_row11.Item("sub1")
                         Lmt2 = data_row11.Item("sub2")
                         If Lode_inv = "L" Then
-                            strSQL3 = "select top 1 * from " & mastory & " where bdate <='" & dd2 & "' or bdate <='" & dd2 & "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
+                            strSQL3 = "select top 1 * from " & mastory & " where bdate <'" & dd2 & "' or bdate ='" & dd2 & "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
                         Else
                             ' Descending order with top 1 keeps only the newest cost entry on or
                             ' before the date.
@@ -269,9 +269,9 @@ Partial Public Class Form103
                         Else
                             ss1 = "0"
                         End If
-                        ' The cost is multiplied by the TextBox1 rate here, the inverse of the
+                        ' The cost is divided by the TextBox1 rate here, the same
                         ' division applied to the displayed price tiers.
-                        If aml = "1" Then ss1 = ss1 * TextBox1.Text.Trim
+                        If aml = "1" Then ss1 = ss1 / TextBox1.Text.Trim
                         ' Cost is stored per base unit; the second unit counts as sub1 base units
                         ' and the third as sub2. Example: base cost 2 with sub1 = 12 gives 24. A
                         ' unit name matching none of the three keeps the base cost.
