@@ -363,7 +363,7 @@ Partial Public Class Form103
             Else
                 Dim dd As New Decimal
                 If bas738 = "2" Then
-                    dd = Val(TextBox17.Text) - Val(TextBox41.Text)
+                    dd = Val(TextBox41.Text) - Val(TextBox17.Text)
                     TextBox6.Text = dd.ToString(countn)
                 Else
                     If bas653 = "1" Then
