@@ -231,7 +231,7 @@ Partial Public Class Form103
         str123 = ToolStripMenuItem1.Text
         ' Scans from the end of the text. For "Price 1: 25.5" (length 13), the ':' at index 7 is
         ' found when istr = 5. Substring(8, 5) then gives " 25.5", which trims to 25.5.
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -261,7 +261,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem2.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -286,7 +286,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem4.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -311,7 +311,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem5.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -336,7 +336,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem6.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -361,7 +361,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem8.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -386,7 +386,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem9.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -411,7 +411,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem10.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
@@ -436,7 +436,7 @@ Partial Public Class Form103
         Dim strr1 As String
         Dim myindex As Decimal
         str123 = ToolStripMenuItem11.Text
-        For istr As Integer = Val("0") To str123.Length
+        For istr As Integer = Val("0") To str123.Length - 1
             If str123.Substring(str123.Length - (istr + 1), 1) = ":" Then
                 strr1 = str123.Substring(str123.Length - (istr), (istr))
                 Exit For
