@@ -126,7 +126,7 @@ Partial Public Class Form103
                 ' And binds tighter than Or, so this reads as (Arabic text test) Or (English text
                 ' test). When the customer box is empty, the "last sale to customer" choice falls
                 ' back to plain "last sale".
-                If TextBox2.Text.Trim = "" And ComboBox6.Text = "سعرآخر بيع للزبون" Or TextBox20.Text.Trim = "" And ComboBox6.Text = "Last sale customer" Then
+                If TextBox2.Text.Trim = "" And ComboBox6.Text = "سعرآخر بيع للزبون" Or TextBox2.Text.Trim = "" And ComboBox6.Text = "Last sale customer" Then
                     If close_lan = "1" Or close_lan = "3" Then
                         ComboBox6.Text = "آخر بيع"
                     ElseIf close_lan = "2" Then
@@ -169,6 +169,7 @@ Partial Public Class Form103
     ''' Loads the invoice logos into PictureBox1, PictureBox6 and, when bas733 is "2", PictureBox3.
     ''' </summary>
     Public Sub lode_hd1hd2(ByVal t1 As String)
+        Dim ser_read As Boolean = False
         Try
             strSQL4 = "select * from hamzaph where txt = @txt "
             data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
@@ -184,6 +185,7 @@ Partial Public Class Form103
                 ' serial is read before the image is decoded, so a decode failure deletes this
                 ' same row in the Catch.
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
                 Dim ms As New System.IO.MemoryStream(byteArray)
                 PictureBox1.Image = System.Drawing.Image.FromStream(ms)
             Else
@@ -191,8 +193,9 @@ Partial Public Class Form103
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة مبيعات الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         Try
             strSQL4 = "select * from hamzaph where txt = 'فاتورة نقطة بيع' "
             data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
@@ -203,6 +206,7 @@ Partial Public Class Form103
                 Dim byteArray() As Byte
                 byteArray = data_set4.Tables(0).Rows(kk4).Item("photo")
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
                 Dim ms As New System.IO.MemoryStream(byteArray)
                 PictureBox6.Image = System.Drawing.Image.FromStream(ms)
             Else
@@ -210,8 +214,9 @@ Partial Public Class Form103
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة نقطة بيع الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         Try
             If bas733 = "2" Then
                 strSQL4 = "select * from hamzaph1 where txt = @txt "
@@ -224,6 +229,7 @@ Partial Public Class Form103
                     Dim byteArray() As Byte
                     byteArray = data_set4.Tables(0).Rows(kk4).Item("photo")
                     Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                    ser_read = True
                     Dim ms As New System.IO.MemoryStream(byteArray)
                     PictureBox3.Image = System.Drawing.Image.FromStream(ms)
                 Else
@@ -232,7 +238,7 @@ Partial Public Class Form103
             End If
         Catch ex As Exception
             MsgBox("الرجاء التحقق من شعار الفاتورة في لوحة التحكم معالج التقارير", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph1", "serial", Erorr_ser)
         End Try
 
     End Sub
@@ -267,7 +273,7 @@ Partial Public Class Form103
             ' image data that was written.
             Dim pic As Byte() = stream.GetBuffer()
             stream.Close()
-            Dim thecon As New SqlConnection(CSUD)
+            Using thecon As New SqlConnection(CSUD)
             Dim thecmd As New SqlCommand
             Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim thecmd1 As New SqlCommand(sql, thecon)
@@ -275,6 +281,7 @@ Partial Public Class Form103
             thecon.Open()
             thecmd1.ExecuteNonQuery()
             thecon.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5353")
         End Try
