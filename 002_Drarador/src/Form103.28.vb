@@ -13,7 +13,11 @@ Partial Public Class Form103
             ' Only index 6, the seventh column, stores this row's Column4 value; other columns
             ' reset wd1 to empty.
             If aa = 6 Then
-                wd1 = DataGridView1.Rows(o).Cells("Column4").Value
+                If IsDBNull(DataGridView1.Rows(o).Cells("Column4").Value) Then
+                    wd1 = ""
+                Else
+                    wd1 = DataGridView1.Rows(o).Cells("Column4").Value
+                End If
             Else
                 wd1 = ""
             End If
