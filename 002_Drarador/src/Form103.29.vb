@@ -12,6 +12,15 @@ Imports CrystalDecisions.Shared
 Partial Public Class Form103
     Inherits System.Windows.Forms.Form
 
+    ' Unit from Column4 of the row last shown by Infooo.
+    Private lode_infoo_unit As String
+
+    Private Sub SetPictureBox2Image(ByVal img As System.Drawing.Image)
+        Dim oldImg As System.Drawing.Image = PictureBox2.Image
+        PictureBox2.Image = img
+        If oldImg IsNot Nothing AndAlso oldImg IsNot img Then oldImg.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Shows the product in row t1 of DataGridView1. ListView4 gets the total and per-store stock.
     ''' ListView1 gets the price levels for the unit named in the row. PictureBox2 gets the product
@@ -67,19 +76,21 @@ Partial Public Class Form103
             If lode_infoo2 = "" Then
                 lode_infoo1 = a1
                 lode_infoo2 = a1
+                lode_infoo_unit = y1
 
             Else
 
                 lode_infoo1 = a1
 
-                ' Only the value from Column1 is compared. Picking another row of the same
-                ' product, even with a different unit in Column4, leaves both lists and the photo
+                ' The value from Column1 and the unit in Column4 are compared. Picking another
+                ' row of the same product with the same unit leaves both lists and the photo
                 ' as they were.
-                If lode_infoo1 = lode_infoo2 Then
+                If lode_infoo1 = lode_infoo2 AndAlso y1 = lode_infoo_unit Then
                     Exit Sub
                 Else
 
                     lode_infoo2 = a1
+                    lode_infoo_unit = y1
                 End If
 
             End If
@@ -88,6 +99,31 @@ Partial Public Class Form103
             ' leaves the previous product on screen.
             ListView1.Items.Clear()
             ListView4.Items.Clear()
+
+            ' Labels are set only for close_lan "1", "2" or "3". For any other value they
+            ' stay Nothing.
+            If close_lan = "1" Or close_lan = "3" Then
+
+                t41142 = "مجموع الكمية"
+
+                t41143 = "المستهلك"
+                t41144 = "مفرق"
+                t41145 = "تصدير"
+                t41146 = "موزع"
+                t41147 = "1/2جملة"
+                t11146 = "جملة"
+            ElseIf close_lan = "2" Then
+
+                t41142 = "Total qua."
+
+                t41143 = "Customer"
+                t41144 = "Retail"
+                t41145 = "Export"
+                t41146 = "Distributor"
+                t41147 = "Half wholesale"
+                t11146 = "Wholesale"
+
+            End If
 
 
             If a1 <> Nothing Or a1 <> "" Then
@@ -110,31 +146,6 @@ Partial Public Class Form103
                     ' With several matches, the last row is used. The query has no ORDER BY, so
                     ' which row comes last follows the order in which SQL Server returns them.
                     data_row34 = data_set34.Tables(0).Rows(kk34)
-
-                    ' Labels are set only for close_lan "1", "2" or "3". For any other value they
-                    ' stay Nothing.
-                    If close_lan = "1" Or close_lan = "3" Then
-
-                        t41142 = "مجموع الكمية"
-
-                        t41143 = "المستهلك"
-                        t41144 = "مفرق"
-                        t41145 = "تصدير"
-                        t41146 = "موزع"
-                        t41147 = "1/2جملة"
-                        t11146 = "جملة"
-                    ElseIf close_lan = "2" Then
-
-                        t41142 = "Total qua."
-
-                        t41143 = "Customer"
-                        t41144 = "Retail"
-                        t41145 = "Export"
-                        t41146 = "Distributor"
-                        t41147 = "Half wholesale"
-                        t11146 = "Wholesale"
-
-                    End If
 
                     ' The first ListView4 row is the total quantity from trem34. Val turns text
                     ' that does not start with a number into 0.
@@ -1235,19 +1246,19 @@ Partial Public Class Form103
                         ' the stream here would break PictureBox2.
                         Dim mstream As New System.IO.MemoryStream(imagx)
 
-                        PictureBox2.Image = System.Drawing.Image.FromStream(mstream)
+                        SetPictureBox2Image(System.Drawing.Image.FromStream(mstream))
 
                     Else
 
                         ' If wph.jpg under pp1 is missing or cannot be read, the error is
-                        ' swallowed. PictureBox2 then keeps whatever image it showed before.
+                        ' swallowed. PictureBox2 is then cleared.
                         Try
                             Dim pathxx As String
                             pathxx = pp1 & "wph.jpg"
-                            PictureBox2.Image = System.Drawing.Image.FromFile(pathxx)
+                            SetPictureBox2Image(System.Drawing.Image.FromFile(pathxx))
 
                         Catch ex As Exception
-
+                            SetPictureBox2Image(Nothing)
                         End Try
 
                     End If
@@ -1258,7 +1269,7 @@ Partial Public Class Form103
 
                 ' This branch runs when the picked row has no value in Column1. It lays out blank
                 ' price rows and shows the default picture, with no database lookup.
-                item = ListView1.Items.Add(t41142)
+                item = ListView4.Items.Add(t41142)
                 item.SubItems.Add("")
 
                 If bas306 = "1" Then
@@ -1307,15 +1318,15 @@ Partial Public Class Form103
                 End If
 
 
-                ' This is the same default-picture fallback as above. A missing file leaves the
-                ' previous image in place.
+                ' This is the same default-picture fallback as above. A missing file clears
+                ' PictureBox2.
                 Try
                     Dim pathxx As String
                     pathxx = pp1 & "wph.jpg"
-                    PictureBox2.Image = System.Drawing.Image.FromFile(pathxx)
+                    SetPictureBox2Image(System.Drawing.Image.FromFile(pathxx))
 
                 Catch ex As Exception
-
+                    SetPictureBox2Image(Nothing)
                 End Try
 
 
