@@ -38,7 +38,9 @@ Partial Public Class Form103
                 Call Get_price_un(t1, TextBox2.Text.Trim, ComboBox6.Text, wd2, t2, DataGridView1.Rows(rr).Cells("Column19").Value.ToString, rr)
                 DataGridView1.Rows(rr).Cells("Column7").Value = CDbl(d_price.ToString(countn))
                 wd3 = Brcod(t1, wd2)
-                DataGridView1.Rows(rr).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(rr).Cells("Column1").Value = wd3
+                End If
                 Call Infooo(rr)
             End If
         Catch ex As Exception
