@@ -50,13 +50,11 @@ Partial Public Class Form103
                         Dim ware As String = ware21.Substring(0, i)
                         exit_2 = ware21.Substring(i + 1, length_year2 - (i + 1))
                         ' A two-digit fraction goes through Val to drop a leading zero, so "05"
-                        ' becomes "5". Shorter fractions are compared with 9 as numbers. If the
-                        ' text ends in ".", the fraction is "", which cannot be converted for that
-                        ' comparison; the outer Catch then reports the error and nothing more is
-                        ' drawn on the page.
+                        ' becomes "5". A one-digit fraction gets a trailing zero. If the text ends
+                        ' in ".", the fraction is "" and is worded as zero.
                         If exit_2.Length = 2 Then
                             exit_2 = Val(exit_2)
-                        ElseIf exit_2 < 9 Then
+                        ElseIf exit_2.Length = 1 Then
                             exit_2 = exit_2 & "0"
                         End If
                         ware3 = Get_String_A(Val(ware))
@@ -554,7 +552,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox31.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number76, number75, number73, number74), sf_35)
+                    myG_.DrawString(TextBox31.Text.Trim, EN_35_skinj, Brushes.Black, New RectangleF(number76, number75, number73, number74), sf_35)
                 End If
                 'take data
                 da_ = data_row12("taa491")
@@ -580,7 +578,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox19.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number86, number85, number83, number84), sf_36)
+                    myG_.DrawString(TextBox19.Text.Trim, EN_36_skinj, Brushes.Black, New RectangleF(number86, number85, number83, number84), sf_36)
                 End If
 
                 'take data
@@ -607,7 +605,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox32.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number96, number95, number93, number94), sf_37)
+                    myG_.DrawString(TextBox32.Text.Trim, EN_37_skinj, Brushes.Black, New RectangleF(number96, number95, number93, number94), sf_37)
                 End If
 
                 'take data
@@ -634,7 +632,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(Me.Label78.Text, EN_11_skinj, Brushes.Black, New RectangleF(number106, number105, number103, number104), sf_38)
+                    myG_.DrawString(Me.Label78.Text, EN_38_skinj, Brushes.Black, New RectangleF(number106, number105, number103, number104), sf_38)
                 End If
                 'take data
                 da_ = data_row12("taa524")
@@ -660,7 +658,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(Me.Label84.Text, EN_11_skinj, Brushes.Black, New RectangleF(number116, number115, number113, number114), sf_39)
+                    myG_.DrawString(Me.Label84.Text, EN_39_skinj, Brushes.Black, New RectangleF(number116, number115, number113, number114), sf_39)
                 End If
                 'take data
                 da_ = data_row12("taa535")
@@ -686,7 +684,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox33.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number126, number125, number123, number124), sf_40)
+                    myG_.DrawString(TextBox33.Text.Trim, EN_40_skinj, Brushes.Black, New RectangleF(number126, number125, number123, number124), sf_40)
                 End If
                 'take data
                 da_ = data_row12("taa546")
@@ -712,7 +710,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox34.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number136, number135, number133, number134), sf_41)
+                    myG_.DrawString(TextBox34.Text.Trim, EN_41_skinj, Brushes.Black, New RectangleF(number136, number135, number133, number134), sf_41)
                 End If
                 'take data
                 da_ = data_row12("taa557")
@@ -738,7 +736,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox36.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number146, number145, number143, number144), sf_42)
+                    myG_.DrawString(TextBox36.Text.Trim, EN_42_skinj, Brushes.Black, New RectangleF(number146, number145, number143, number144), sf_42)
                 End If
                 'take data
                 da_ = data_row12("taa568")
@@ -764,7 +762,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox35.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number156, number155, number153, number154), sf_43)
+                    myG_.DrawString(TextBox35.Text.Trim, EN_43_skinj, Brushes.Black, New RectangleF(number156, number155, number153, number154), sf_43)
                 End If
 
                 'take data
@@ -791,7 +789,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(datese4, EN_11_skinj, Brushes.Black, New RectangleF(number166, number165, number163, number164), sf_44)
+                    myG_.DrawString(datese4, EN_44_skinj, Brushes.Black, New RectangleF(number166, number165, number163, number164), sf_44)
                 End If
                 'take data
                 da_ = data_row12("taa590")
@@ -817,7 +815,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(tt_time1, EN_11_skinj, Brushes.Black, New RectangleF(number176, number175, number173, number174), sf_45)
+                    myG_.DrawString(tt_time1, EN_45_skinj, Brushes.Black, New RectangleF(number176, number175, number173, number174), sf_45)
                 End If
                 'take data
                 da_ = data_row12("taa601")
@@ -843,7 +841,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox11.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number186, number185, number183, number184), sf_46)
+                    myG_.DrawString(TextBox11.Text.Trim, EN_46_skinj, Brushes.Black, New RectangleF(number186, number185, number183, number184), sf_46)
                 End If
 
                 'take data
@@ -870,7 +868,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox12.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number196, number195, number193, number194), sf_47)
+                    myG_.DrawString(TextBox12.Text.Trim, EN_47_skinj, Brushes.Black, New RectangleF(number196, number195, number193, number194), sf_47)
                 End If
 
                 'take data
@@ -897,7 +895,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox13.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number206, number205, number203, number204), sf_48)
+                    myG_.DrawString(TextBox13.Text.Trim, EN_48_skinj, Brushes.Black, New RectangleF(number206, number205, number203, number204), sf_48)
                 End If
 
                 'take data
@@ -906,7 +904,7 @@ Partial Public Class Form103
                 Dim number214 As String = data_row12("taa636")
                 Dim number215 As String = data_row12("taa637")
                 Dim number216 As String = data_row12("taa638")
-                Dim number217 As String = data_row12("taa39")
+                Dim number217 As String = data_row12("taa639")
                 Dim number218 As String = data_row12("taa640")
                 Dim number219 As String = data_row12("taa641")
                 Dim number220 As String = data_row12("taa642")
@@ -924,7 +922,7 @@ Partial Public Class Form103
                 End If
 
                 If da_ = "1" Then
-                    myG_.DrawString(TextBox14.Text.Trim, EN_11_skinj, Brushes.Black, New RectangleF(number216, number215, number213, number214), sf_49)
+                    myG_.DrawString(TextBox14.Text.Trim, EN_49_skinj, Brushes.Black, New RectangleF(number216, number215, number213, number214), sf_49)
                 End If
                 '-----------------------------------------------------------
                 'take data
@@ -1497,7 +1495,7 @@ Partial Public Class Form103
                 from_row = to_row + 1
                 ' row_voice is one less than taa319 because to_row = from_row + row_voice is
                 ' inclusive, so a full page holds taa319 grid rows. A taa319 of 1 makes row_voice
-                ' zero, and the page count below divides by it.
+                ' zero, so each page holds one row.
                 row_voice = data_row12("taa319") - 1
                 ' The row height (taa97) and first-row y (taa98) come from the column-0 group and
                 ' are shared by every grid column. Both go through implicit string-to-number
@@ -1506,9 +1504,9 @@ Partial Public Class Form103
                 stapno1 = stapnameenstype1222
 
                 ' The total in "page X of Y" is recomputed on every page from cr11 and row_voice.
-                ' With cr11 = 25 and row_voice = 10 it is Ceiling(2.5) = 3, matching the three
+                ' With cr11 = 25 and row_voice = 10 it is Ceiling(26 / 11) = 3, matching the three
                 ' pages in the example above.
-                numberee = cr11 / row_voice
+                numberee = (cr11 + 1) / (row_voice + 1)
                 numberee = Math.Ceiling(Val(numberee))
 
                 ' pageNum is never reset in this method, so it must start from zero for each print
@@ -1567,7 +1565,7 @@ Partial Public Class Form103
                                 e.Graphics.DrawString(value_edit, EN_1222_skinj, Brushes.Black, New RectangleF(number010071 - 3, stapno1, number010073, Convert.ToSingle(stapno)), sf_52)
                             End If
                         ElseIf j = "1" Then
-                            If number6007 = "1" Then
+                            If number6007 = "1" And close_lan <> "2" Then
                                 ' bas136 chooses what column 1's box shows. "3" stacks this cell
                                 ' and column 2 on two lines joined by nline, "2" shows column 2
                                 ' only, and anything else shows column 1 only.
@@ -2165,7 +2163,7 @@ Partial Public Class Form103
                 Dim n675 As String = data_row12("taa675")
                 Dim n676 As String = data_row12("taa676")
 
-                Dim a1_skinj43To As New Font(n671, CSng(n314), FontStyle.Bold, GraphicsUnit.Point)
+                Dim a1_skinj43To As New Font(n671, CSng(If(Val(n672) = 0, n314, n672)), FontStyle.Bold, GraphicsUnit.Point)
                 Dim sfa14To As New StringFormat
                 If n676 = "1" Then
                     sfa14To.Alignment = StringAlignment.Far
@@ -2191,7 +2189,7 @@ Partial Public Class Form103
                 Dim n678b As String = data_row12("taa678")
                 Dim n688 As String = data_row12("taa688")
 
-                Dim a1_skinj43From As New Font(n683, CSng(n314), FontStyle.Bold, GraphicsUnit.Point)
+                Dim a1_skinj43From As New Font(n683, CSng(If(Val(n684) = 0, n314, n684)), FontStyle.Bold, GraphicsUnit.Point)
                 Dim sfa14From As New StringFormat
                 If n688 = "1" Then
                     sfa14From.Alignment = StringAlignment.Far
@@ -2218,7 +2216,7 @@ Partial Public Class Form103
                 Dim n699 As String = data_row12("taa699")
                 Dim n700 As String = data_row12("taa700")
 
-                Dim a2_skinj21under As New Font(n695, CSng(n314), FontStyle.Bold, GraphicsUnit.Point)
+                Dim a2_skinj21under As New Font(n695, CSng(If(Val(n696) = 0, n314, n696)), FontStyle.Bold, GraphicsUnit.Point)
                 Dim sfa22under As New StringFormat
                 If n700 = "1" Then
                     sfa22under.Alignment = StringAlignment.Far
@@ -2291,10 +2289,10 @@ Partial Public Class Form103
                     ' Both sides go through Val, so the same culture-independent reading applies
                     ' as for the total.
                     Qty_bal = Val(TextBox17.Text.Trim) - Val(Label41.Text.Trim)
-                    Qty_bal.ToString(countn)
+                    Dim Qty_bal_text As String = Qty_bal.ToString(countn)
 
                     'Left Head
-                    myG_.DrawString(Qty_bal, a0_skinj, Brushes.Black, New RectangleF(n346, n345, n343, n344), sfa220)
+                    myG_.DrawString(Qty_bal_text, a0_skinj, Brushes.Black, New RectangleF(n346, n345, n343, n344), sfa220)
 
                 End If
 
