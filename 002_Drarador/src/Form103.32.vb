@@ -430,14 +430,14 @@ Partial Public Class Form103
             Application.DoEvents()
 
             ToolStripLabel5.Visible = False
-            ToolStripButton2.Enabled = True
+            If Not (usella = "0" And usellu = "0") Then ToolStripButton2.Enabled = True
             ToolStripLabel4.Visible = False
 
-            ' Only the Arabic payment texts are matched here. In English mode ComboBox1 reads
-            ' "Cash" or "Credit", so ToolStripButton10 keeps its state.
-            If ComboBox1.Text = "آجل" Then
+            ' Only the cash and credit payment texts, Arabic or English, are matched here. Any
+            ' other payment text leaves ToolStripButton10 in its state.
+            If ComboBox1.Text = "آجل" Or ComboBox1.Text = "Credit" Then
                 ToolStripButton10.Enabled = False
-            ElseIf ComboBox1.Text = "نقدي" Then
+            ElseIf ComboBox1.Text = "نقدي" Or ComboBox1.Text = "Cash" Then
                 ToolStripButton10.Enabled = True
             End If
 
@@ -526,7 +526,10 @@ Partial Public Class Form103
             Try
                 Dim imagew As String
                 imagew = pp1 & "wph.jpg"
-                PictureBox2.Image = Image.FromFile(imagew)
+                Dim newImage As Image = Image.FromFile(imagew)
+                Dim oldImage As Image = PictureBox2.Image
+                PictureBox2.Image = newImage
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             Catch ex As Exception
 
             End Try
