@@ -150,7 +150,7 @@ Partial Public Class Form103
             ' can continue only when msg1_103 = 5 and Label25 is the exact negation, e.g. Label92
             ' = -50 with Label25 = 50; TextBox6 then takes 50 and Label92 is cleared, so the later
             ' card check also passes.
-            If Val(Label92.Text.Trim) <> 0 And ComboBox1.Text = "بطاقة" Then
+            If Val(Label92.Text.Trim) <> 0 And (ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card") Then
                 If msg1_103 = 5 Then
                     If Val(Label25.Text) = (Val(Label92.Text.Trim) * -1) Then
                         TextBox6.Text = Val(Label25.Text)
@@ -231,12 +231,12 @@ Partial Public Class Form103
                         ' and the check goes on to amok.
                         Try
                             If ListBox3.Items.Count >= 0 Then
-                                For bb As Integer = "0" To ListBox3.Items.Count
+                                For bb As Integer = "0" To ListView3.Items.Count - 1
                                     ListView3.Items(bb).Checked = True
                                 Next
                             End If
                             If ListBox2.Items.Count >= 0 Then
-                                For Abo As Integer = "0" To ListBox2.Items.Count
+                                For Abo As Integer = "0" To ListView2.Items.Count - 1
                                     ListView2.Items(Abo).Checked = True
                                 Next
                             End If
@@ -498,7 +498,7 @@ Partial Public Class Form103
             End If
             ' Each card amount above zero needs its card type, and a remainder amount needs its
             ' cash account. On failure the payments tab opens at the empty field.
-            If ComboBox1.Text = "بطاقة" Then
+            If ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card" Then
                 If add_fa = "0" AndAlso saveeee = "1" AndAlso Val(Label92.Text) <> 0 Then
                     MsgBox("لا يمكن حفظ الفاتورة لان مجموع الدفعات لا تساوي القيمة المطلوبة للفاتورة", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     TabControl1.SelectedTab = TabItem2
