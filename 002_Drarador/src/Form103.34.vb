@@ -64,13 +64,13 @@ Partial Public Class Form103
                         data_row19 = data_set19.Tables(0).Rows(kk19)
                         If user_name <> data_row19.Item("bname") Then
                             If btm = "1" Then
-                                ' Rows come back ascending by bnumber and the last one is
-                                ' taken. With btm "1" that is the highest of the user's
-                                ' numbers below dd; with btm 2 it is the highest of the user's
-                                ' numbers above dd.
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @uname and bnumber < '" & dd & "' and brank <= @urank order by bnumber"
+                                ' Rows come back ascending by bnumber for btm "1" and
+                                ' descending for btm 2, and the last one is taken. With btm "1"
+                                ' that is the highest of the user's numbers below dd; with btm 2
+                                ' it is the lowest of the user's numbers above dd.
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @uname and bnumber < '" & dd & "' and brank <= @urank and bill40=@branch order by bnumber"
                             ElseIf btm = 2 Then
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @uname and bnumber > '" & dd & "' and brank <= @urank and bill40=@branch order by bnumber"
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @uname and bnumber > '" & dd & "' and brank <= @urank and bill40=@branch order by bnumber desc"
                             End If
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
                             data_adapter20.SelectCommand.Parameters.AddWithValue("@uname", If(user_name, ""))
@@ -168,11 +168,11 @@ Partial Public Class Form103
                     ToolStripTextBox1.Text = now_number_bill
                     invoice_id1 = now_number_bill
                     If bas649 = "" Then
-                        ' When bas649 is "1" no ORDER BY is given, so the order of the lines,
-                        ' and which row is read as kk15, depends on the server.
+                        ' Both queries order the lines by serial, so the last line is the
+                        ' row read as kk15.
                         strsql15 = "select * from bill2 where bill31='' and bnumber = '" & dd & "' order by serial"
                     ElseIf bas649 = "1" Then
-                        strsql15 = "select * from bill2 where bill31='' and bnumber = '" & dd & "' and bill40=@branch "
+                        strsql15 = "select * from bill2 where bill31='' and bnumber = '" & dd & "' and bill40=@branch order by serial"
                     End If
                     data_adapter15 = New SqlClient.SqlDataAdapter(strsql15, CSUD)
                     data_adapter15.SelectCommand.Parameters.AddWithValue("@branch", ToolStripComboBox2.Text)
@@ -485,7 +485,7 @@ Partial Public Class Form103
                             ar = Modify_table(ar)
                             ar = Modify_table(ar)
                             Try
-                                strSQL47 = "select * top 1 * from " & ar & " "
+                                strSQL47 = "select top 1 * from " & ar & " "
                                 data_adapter47 = New SqlClient.SqlDataAdapter(strSQL47, CSUD)
                                 data_set47 = New DataSet()
                                 data_adapter47.Fill(data_set47)
@@ -744,7 +744,7 @@ Partial Public Class Form103
                             kk11 = data_set11.Tables(0).Rows.Count - 1
                             If kk11 >= 0 Then
                                 data_row11 = data_set11.Tables(0).Rows(kk11)
-                                combcc1FID2.Dispose()
+                                combcc1FID2.Items.Clear()
                                 combcc1FID2.Items.Add(data_row11.Item("unite1"))
                                 combcc1FID2.Items.Add(data_row11.Item("unite2"))
                                 combcc1FID2.Items.Add(data_row11.Item("unite3"))
@@ -759,7 +759,7 @@ Partial Public Class Form103
                             kk11 = data_set11.Tables(0).Rows.Count - 1
                             If kk11 >= 0 Then
                                 data_row11 = data_set11.Tables(0).Rows(kk11)
-                                combcc1FID.Dispose()
+                                combcc1FID.Items.Clear()
                                 combcc1FID.Items.Add(data_row11.Item("trem25"))
                                 combcc1FID.Items.Add(data_row11.Item("trem28"))
                                 combcc1FID.Items.Add(data_row11.Item("trem29"))
@@ -852,10 +852,14 @@ Partial Public Class Form103
                         Next
                     End If
                     ' After the loop, data_row15 is again row kk15. On the new-invoice path it
-                    ' is not assigned in this method, so these two labels read whatever row it
-                    ' already held.
-                    Label72.Text = data_row15.Item("bill142")
-                    Label69.Text = data_row15.Item("bill143")
+                    ' is not assigned in this method, so these two labels are cleared instead.
+                    If kk15 >= 0 Then
+                        Label72.Text = data_row15.Item("bill142")
+                        Label69.Text = data_row15.Item("bill143")
+                    Else
+                        Label72.Text = ""
+                        Label69.Text = ""
+                    End If
 
                     DataGridView1.EndEdit()
 
