@@ -116,9 +116,10 @@ Partial Public Class Form103
             If e.KeyChar = Chr(13) Then
                 Dim rr As Integer
                 Try
-                    ' Enter takes the row above CurrentRow, unlike double-click. If that index is
-                    ' -1, Rows throws and the outer Catch ends the handler silently.
+                    ' Enter takes the row above CurrentRow, unlike double-click. With a single row
+                    ' Enter does not move, so an index of -1 takes row 0.
                     rr = DataGridView2.CurrentRow.Index.ToString - 1
+                    If rr < 0 Then rr = "0"
                 Catch ex As Exception
                     rr = "0"
                 End Try
@@ -135,6 +136,7 @@ Partial Public Class Form103
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
     End Sub
 
