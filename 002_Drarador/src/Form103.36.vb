@@ -34,13 +34,13 @@ Partial Public Class Form103
                     data_row19 = data_set19.Tables(0).Rows(kk19)
                     If user_name <> data_row19("bname") Then
                         If btm = "1" Then
-                            ' Both queries sort ascending and the last row is taken. So btm "1"
-                            ' lands on this user's nearest lower bill, and btm 2 lands on their
-                            ' highest bill above. With this user's bills 3, 5 and 9 and a request
-                            ' for 7, btm "1" gives 5 and btm 2 gives 9.
+                            ' The btm "1" query sorts ascending and the btm 2 query descending, and
+                            ' the last row is taken. So btm "1" lands on this user's nearest lower
+                            ' bill, and btm 2 on their nearest higher bill. With this user's bills 3, 5
+                            ' and 9 and a request for 7, btm "1" gives 5 and btm 2 gives 9.
                             strSQL20 = "select * from billt1 where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                         ElseIf btm = 2 Then
-                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
 
                         End If
                         data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
@@ -53,6 +53,7 @@ Partial Public Class Form103
                         If kk20 >= 0 Then
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             MsgBox("عذراً لا يوجد فواتير خاصة بك", vbMsgBoxRight + vbInformation, "تنبيه")
                             ToolStripTextBox1.Text = now_number_bill
@@ -89,6 +90,7 @@ Partial Public Class Form103
                         If kk20 >= 0 Then
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             MsgBox("عذراً لا يوجد فواتير خاصة بك", vbMsgBoxRight + vbInformation, "تنبيه")
                             ToolStripTextBox1.Text = now_number_bill
@@ -468,11 +470,11 @@ Partial Public Class Form103
                         ' Column28 is always cleared for loaded rows.
                         DataGridView1.Rows(i).Cells("Column28").Value = ""
                     Next
+                    ' After the loop, data_row15 is again the last item row, the same one the header
+                    ' used.
+                    Label22.Text = data_row15("bill1")
+                    TextBox40.Text = data_row15("bill3")
                 End If
-                ' After the loop, data_row15 is again the last item row, the same one the header
-                ' used.
-                Label22.Text = data_row15("bill1")
-                TextBox40.Text = data_row15("bill3")
                 Lap_datagridveiw1()
 
                 mjmek = "0"
