@@ -16,8 +16,8 @@ Partial Public Class Form103
                 Exit Sub
             End If
             Dim currentas = CDec(Val(Label22.Text))
-            ' Decimal division by zero throws when Label22 reads as 0 or is not numeric. The empty
-            ' Catch swallows that, so no row changes and TextBox6 keeps its value.
+            ' Decimal division by zero throws when Label22 reads as 0 or is not numeric. The
+            ' Catch reports that, so no row changes and TextBox6 keeps its value.
             n1 = n / currentas
 
             ' The per-unit factor is rounded to six decimals. For example, n = 100 and Label22 =
@@ -30,7 +30,7 @@ Partial Public Class Form103
             Dim i As Integer = "0"
             Dim r As Decimal
             ' The bound is inclusive, so cr11 has to be the last row index. A larger value throws
-            ' on Rows(i), and the empty Catch ends the loop silently.
+            ' on Rows(i), and the Catch ends the loop with a message.
             For i = 0 To cr11
                 ' A line's share is Column7 times the factor. With Column7 = 20 and n1 = 0.25,
                 ' Column8 becomes 5.
@@ -50,6 +50,7 @@ Partial Public Class Form103
             TextBox6.Text = n - distribute_iyal_tiatle
             Refdata()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Private Sub DataGridView1_MouseClick(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseClick
@@ -467,11 +468,13 @@ Partial Public Class Form103
 
         End If
     End Sub
+    Private save_failed As Boolean
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         ' invoice_id has to be set first, because every line saved by Process6_Exited is written
         ' under it.
         invoice_id = ToolStripTextBox1.Text.Trim
         Process6_Exited(sender, e)
+        If save_failed Then Exit Sub
 
         MsgBox("لقد تم حفظ طلب الشراء الحال بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
@@ -481,6 +484,7 @@ Partial Public Class Form103
     Private Sub Process6_Exited(sender As Object, e As EventArgs) Handles Process6.Exited
 
         Try
+            save_failed = False
 
             ' The date is stored as a yyyy/MM/dd string.
             Dim date_iss1 As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")
@@ -564,6 +568,7 @@ Partial Public Class Form103
 
 
         Catch ex As Exception
+            save_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4363")
         End Try
 
