@@ -16,6 +16,8 @@ Partial Public Class Form103
     Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         Dim kk As Integer
         Dim coon11, quan11, coon19 As String
+        Static recalc_busy As Boolean
+        If recalc_busy Then Exit Sub
         Try
             ' CellValueChanged fires again for every cell this handler writes. A dg_doo of 2 stops
             ' that re-entry. The Finally block always sets it back to 1, including on this early
@@ -38,6 +40,7 @@ Partial Public Class Form103
             ' Only edits in columns 14 and 15 recalculate the line.
             If kk = "14" Or kk = "15" Then
                 dg_doo = 2
+                recalc_busy = True
                 quan11 = DataGridView1.Rows.Item(ron).Cells("Column1").Value
                 coon11 = DataGridView1.Rows.Item(ron).Cells("Column2").Value
                 coon19 = DataGridView1.Rows.Item(ron).Cells("Column4").Value
@@ -93,6 +96,7 @@ Partial Public Class Form103
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4617")
         Finally
             dg_doo = 1
+            recalc_busy = False
         End Try
     End Sub
     Private Sub TextBox31_Leave(sender As Object, e As EventArgs) Handles TextBox31.Leave
@@ -375,20 +379,22 @@ Partial Public Class Form103
 
                 per_amou = data_row11.Item("a_percent")
 
-                ' When taa83 is "1", both commission accounts are required. Me.Close does not
-                ' leave this method, so the remaining steps still run.
+                ' When taa83 is "1", both commission accounts are required. A missing account
+                ' closes the form and leaves this method.
                 If data_row11.Item("taa83") = "1" Then 'سند صرف
                     per_dou = data_row11.Item("taa83")
 
                     If data_row11.Item("taa84") = "" Then
                         MsgBox("الرجاء تعيين حساب مدين مصروف العمولة للمندوب في دليل الموظفين", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc1 = data_row11.Item("taa84") ' من حـــ / حساب مدين
                     End If
                     If data_row11.Item("taa85") = "" Then
                         MsgBox("الرجاء تعيين حساب دائن مستحق العمولة للمندوب في دليل الموظفين", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc2 = data_row11.Item("taa85") '  الى حـــ / حساب دائن
                     End If
@@ -1972,7 +1978,7 @@ Partial Public Class Form103
                 ' When the probe returns any row or throws, bas01 becomes bas249. Only an empty
                 ' result keeps the bill43 value.
                 Try
-                    strSQL47 = "select * top 1 * from " & t_acc1 & " "
+                    strSQL47 = "select top 1 * from " & t_acc1 & " "
                     data_adapter47 = New System.Data.SqlClient.SqlDataAdapter(strSQL47, CSUD)
                     data_set47 = New System.Data.DataSet
                     data_adapter47.Fill(data_set47)
