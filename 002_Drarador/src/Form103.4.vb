@@ -175,7 +175,7 @@ Partial Public Class Form103
                             ' "05" becomes "5", meaning 5 hundredths.
                             If P1.Length = 2 Then
                                 P1 = Val(P1)
-                            ElseIf P1 < 9 Then
+                            ElseIf P1.Length = 1 Then
                                 P1 = P1 & "0"
 
 
