@@ -97,7 +97,7 @@ Partial Public Class Form103
                             fracPart = txtAmount.Substring(pos + 1, lenAmount - (pos + 1))
                             If fracPart.Length = 2 Then
                                 fracPart = Val(fracPart)
-                            ElseIf fracPart <= 9 Then
+                            ElseIf fracPart.Length > 0 AndAlso fracPart <= 9 Then
                                 fracPart = fracPart & "0"
                             End If
                             intWords = Get_String_A(Val(intPart))
