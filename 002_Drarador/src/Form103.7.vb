@@ -19,14 +19,15 @@ Partial Public Class Form103
             ToolStrip2.Renderer = New System.Windows.Forms.ToolStripProfessionalRenderer(mnuColoring)
             Text = "فاتورة مبيعات " & comp_name
             ' Only "1", "2" or "3" are accepted. Any other stored value, including a missing one,
-            ' is written back as 1. serch_name1 itself is not changed here, so on that pass none
-            ' of the three radio buttons is checked.
+            ' is written back as 1, and serch_name1 is set to "1" so RadioButton6 is checked on
+            ' that pass.
             serch_name1 = GetSetting("Drarador", "ranom", "flat55", "")
 
             If Not (serch_name1 = "1" Or serch_name1 = "2" _
             Or serch_name1 = "3") Then
                 SaveSetting("Drarador", "ranom", "flat55", 1)
                 serch1 = "1"
+                serch_name1 = "1"
             End If
             If serch_name1 = "1" Then
                 RadioButton6.Checked = True
