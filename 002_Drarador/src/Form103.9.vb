@@ -298,7 +298,6 @@ Partial Public Class Form103
                             For ii As Integer = "0" To kk11
 
                                 data_row11 = data_set11.Tables(0).Rows(ii)
-                                DataGridView1.Rows.Add()
                                 se11 = se11 + 1
 
                                 ' This branch addresses cells by column name. The cells are the
