@@ -77,8 +77,9 @@ Partial Public Class Form104
                 data_row22 = data_set22.Tables(0).Rows(skk)
                 ComboBox10.Text = data_row22("last_mer")
             Else
-                ' Runs only when the flagged-row count is not exactly one. Its units are added
-                ' after the ones already loaded above.
+                ' Runs only when the flagged-row count is not exactly one. The list is cleared
+                ' first, so its units replace the ones already loaded above.
+                ComboBox10.Items.Clear()
                 strSQL22 = "select * from treetable where aend ='3' "
                 data_adapter22 = New SqlDataAdapter(strSQL22, CSUD)
                 data_set22 = New DataSet
