@@ -34,8 +34,10 @@ Partial Public Class Form104
             data_adapter23.Fill(data_set23)
             ' With an empty unites table, kk23 is -1 and the loop does not run.
             kk23 = data_set23.Tables(0).Rows.Count - 1
-            ' Only ComboBox3, 1 and 4 are cleared here. ComboBox8, 9 and 5 keep the items they
-            ' already had.
+            ' All six unit lists are cleared here before they are filled again.
+            ComboBox8.Items.Clear()
+            ComboBox9.Items.Clear()
+            ComboBox5.Items.Clear()
             ComboBox3.Items.Clear()
             ComboBox1.Items.Clear()
             ComboBox4.Items.Clear()
@@ -136,7 +138,9 @@ Partial Public Class Form104
             TabControl2.SelectedTab = tabItem1
             pht = pp1 + "wph.jpg"
             ' Image.FromFile keeps the file open while the image is in use.
+            Dim oldImg As Image = PictureBox3.Image
             PictureBox3.Image = Image.FromFile(pht)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' "n" means no new photo was chosen, so pr_photo removes any stored photo for this
             ' item instead of inserting one.
             picok = "n"
@@ -176,9 +180,8 @@ Partial Public Class Form104
 
             ElseIf picok <> "B" Then
 
-                ' The delete runs on oCmd's connection and ends before conn2 opens. If the file
-                ' read or the insert then fails, the old photo is already removed.
-                Call delet_record2("lib_ph", "txt", uk)
+                ' The delete and the insert run in one transaction on conn2 after the file is
+                ' read, so a failed read or insert keeps the old photo.
                 Dim cmd As SqlCommand = _
                     New SqlCommand("INSERT INTO lib_ph (photo,txt) VALUES (@photo,@txt)", conn2)
                 ' Read the file and convert it to Byte Array
@@ -200,11 +203,19 @@ Partial Public Class Form104
 
 
                 conn2.Open()
+                Dim tran As SqlTransaction = conn2.BeginTransaction()
+                Dim dcmd As New SqlCommand("delete from lib_ph where txt = @t2 ", conn2, tran)
+                dcmd.Parameters.AddWithValue("@t2", If(uk, ""))
+                dcmd.ExecuteNonQuery()
+                cmd.Transaction = tran
                 cmd.ExecuteNonQuery()
+                tran.Commit()
                 conn2.Close()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, 48, "DorroRio - A2773")
+        Finally
+            If conn2 IsNot Nothing Then conn2.Close()
         End Try
     End Sub
     ''' <summary>
