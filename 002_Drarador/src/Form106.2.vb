@@ -10,6 +10,7 @@ Partial Public Class Form106
 
     Dim strSQL1 As String
     Dim cc1, cc2, cc3 As Integer
+    Dim in_reset As Boolean
 
 
     ''' <summary>
@@ -250,9 +251,14 @@ Partial Public Class Form106
     ''' Clears every search field except the one named by t1: 1 keeps ComboBox1, 2 keeps TextBox3
     ''' and TextBox4, 4 keeps TextBox1, 5 keeps ComboBox2, 6 keeps TextBox2. Mode 3 and any other
     ''' value do nothing. Clearing a text box that still holds text raises its TextChanged. Those
-    ''' handlers return early on empty text but still run their own reset in Finally.
+    ''' handlers return early on empty text, and their own reset in Finally is skipped while a
+    ''' reset is already running.
     ''' </summary>
     Sub r_press(ByVal t1 As Integer)
+        If in_reset Then
+            Exit Sub
+        End If
+        in_reset = True
         Try
             If t1 = 1 Then
                 TextBox3.Text = ""
@@ -379,6 +385,8 @@ Partial Public Class Form106
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2790")
+        Finally
+            in_reset = False
         End Try
 
     End Sub
@@ -628,9 +636,11 @@ Partial Public Class Form106
 
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
         If cc3 = 1 Then
+            Dim keep_text As String = ComboBox5.GetItemText(ComboBox5.SelectedItem)
             n_press = 2
             r_press(n_press)
             cc3 = 0
+            ComboBox5.Text = keep_text
         End If
         n_press = 2
 
