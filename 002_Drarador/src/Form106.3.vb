@@ -308,9 +308,9 @@ Partial Public Class Form106
                     data_set102 = New DataSet
                     data_adapter102.Fill(data_set102)
                     kk102 = data_set102.Tables(0).Rows.Count - 1
-                    ' Exactly one active item must carry this name. None shows a message, returns
-                    ' focus to TextBox3 and stops.
-                    If kk102 = 0 Then
+                    ' When several active items carry this name, the last row returned is used.
+                    ' None shows a message, returns focus to TextBox3 and stops.
+                    If kk102 >= 0 Then
                         data_row102 = data_set102.Tables(0).Rows(kk102)
                         e001 = data_row102.Item("unite1")
                         e002 = data_row102.Item("unite2")
@@ -464,10 +464,10 @@ Partial Public Class Form106
                     ' row by row.
                     lap_datagridveiw1()
                     ' *********************************************************************************************************************    حساب اسكتشاف العجز
-                    Dim ff1 As Decimal = 0
+                    Dim ff1 As Decimal = ub13
                     Dim ff2 As Decimal = 0
                     ' These are the running totals for the movement list. Column 9 accumulates
-                    ' column 6, column 10 accumulates column 7, and column 11 shows their
+                    ' the opening balance plus column 6, column 10 accumulates column 7, and column 11 shows their
                     ' difference only while issued exceeds received. Example: rows (10, 0), (0,
                     ' 4), (0, 9) give column 9 as 10, 10, 10, column 10 as 0, 4, 13, and column 11
                     ' as 0, 0, -3. Val turns blank cells, such as those of the opening-balance
@@ -499,6 +499,7 @@ Partial Public Class Form106
                     data_set102 = New DataSet
                     data_adapter102.Fill(data_set102)
                     kk102 = data_set102.Tables(0).Rows.Count - 1
+                    Dim many_items As Boolean = kk102 > 0
                     ' This is the single-item case: the item's fields and table come from the only
                     ' matching row.
                     If kk102 = 0 Then
@@ -801,9 +802,15 @@ Partial Public Class Form106
                         Me.TextBox4.Focus()
                         Exit Sub
                     End If
-                    DataGridView1.Visible = True
-                    DataGridView1.BringToFront()
-                    DataGridView2.Visible = False
+                    If many_items Then
+                        DataGridView1.Visible = False
+                        DataGridView2.Visible = True
+                        DataGridView2.BringToFront()
+                    Else
+                        DataGridView1.Visible = True
+                        DataGridView1.BringToFront()
+                        DataGridView2.Visible = False
+                    End If
                     strSQL3 = "select * from drarador016 order by taa01,taa14 asc "
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                     data_set3 = New DataSet
@@ -830,7 +837,7 @@ Partial Public Class Form106
                     lap_datagridveiw1()
                     ' ************************************************************************************************************************************
                     ' *********************************************************************************************************************    حساب اسكتشاف العجز
-                    Dim ff1 As Decimal = 0
+                    Dim ff1 As Decimal = ub13
                     Dim ff2 As Decimal = 0
                     ' This applies the same running totals as the name branch, over the rows just
                     ' loaded from drarador016.
@@ -853,11 +860,11 @@ Partial Public Class Form106
                     ' period do not appear.
                     e014 = ComboBox5.Text
                     If e014 = "كل المستودعات" Then
-                        ' Ordering by amo1 is what places an item's bill lines next to each other
+                        ' Ordering by material is what places an item's bill lines next to each other
                         ' for the repeat check below.
-                        strSQL3 = "select * from bill12 WHERE bdate >= '" & ddate1 & "' and bdate <= '" & ddate2 & "' order by amo1 "
+                        strSQL3 = "select * from bill12 WHERE bdate >= '" & ddate1 & "' and bdate <= '" & ddate2 & "' order by material "
                     Else
-                        strSQL3 = "select * from bill12 WHERE s_house = @place and bdate >= '" & ddate1 & "' and bdate <= '" & ddate2 & "' order by amo1 "
+                        strSQL3 = "select * from bill12 WHERE s_house = @place and bdate >= '" & ddate1 & "' and bdate <= '" & ddate2 & "' order by material "
                     End If
 
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
@@ -867,7 +874,7 @@ Partial Public Class Form106
                     kk3 = data_set3.Tables(0).Rows.Count - 1
                     For ix As Integer = 0 To kk3
                         data_row3 = data_set3.Tables(0).Rows(ix)
-                        ' Rows arrive ordered by amo1, and an item is skipped only when its
+                        ' Rows arrive ordered by material, and an item is skipped only when its
                         ' material equals the previous row's. Each item is therefore processed
                         ' once only if its rows come out next to each other. The first row always
                         ' counts as new.
