@@ -35,9 +35,8 @@ Partial Public Class Form106
 
     Public Sub AutoNumberDataGridRows(dgv As DataGridView)
         Try
-            ' Widens the row headers to 60 so the numbers fit. This is always applied to
-            ' DataGridView1, whichever grid is passed in.
-            DataGridView1.RowHeadersWidth = 60
+            ' Widens the row headers of the passed grid to 60 so the numbers fit.
+            dgv.RowHeadersWidth = 60
             Dim RowNumber As Integer = 1
             For Each Row As DataGridViewRow In dgv.Rows
                 ' Numbering starts at 1 and skips the new-row placeholder, so it matches the data
@@ -151,36 +150,36 @@ Partial Public Class Form106
             b_s01 = Me.ComboBox1.Text
             b_s02 = ""
             b_s03 = ""
-        ElseIf Me.TextBox3.Text <> "" Or Me.ComboBox5.Text <> "" Then
+        ElseIf Me.TextBox3.Text <> "" And Me.ComboBox5.Text <> "" Then
             t_s01 = "مادة"
             b_s01 = Me.TextBox3.Text
             b_s02 = "مستودع"
             b_s03 = Me.ComboBox5.Text
 
 
-        ElseIf Me.TextBox3.Text <> "" Or Me.ComboBox5.Text = "" Then
+        ElseIf Me.TextBox3.Text <> "" And Me.ComboBox5.Text = "" Then
             t_s01 = "مادة"
             b_s01 = Me.TextBox3.Text
             b_s02 = ""
             b_s03 = ""
 
-        ElseIf Me.TextBox4.Text <> "" Or Me.ComboBox5.Text <> "" Then
+        ElseIf Me.TextBox4.Text <> "" And Me.ComboBox5.Text <> "" Then
             t_s01 = "مادة"
             b_s01 = Me.TextBox4.Text
             b_s02 = "مستودع"
             b_s03 = Me.ComboBox5.Text
-        ElseIf Me.TextBox4.Text <> "" Or Me.ComboBox5.Text = "" Then
+        ElseIf Me.TextBox4.Text <> "" And Me.ComboBox5.Text = "" Then
             t_s01 = "مادة"
             b_s01 = Me.TextBox4.Text
             b_s02 = ""
             b_s03 = ""
-        ElseIf Me.TextBox1.Text <> "" Or Me.ComboBox5.Text <> "" Then
+        ElseIf Me.TextBox1.Text <> "" And Me.ComboBox5.Text <> "" Then
             t_s01 = "مجموعة"
             b_s01 = Me.TextBox1.Text
             b_s02 = "مستودع"
             b_s03 = Me.ComboBox5.Text
 
-        ElseIf Me.TextBox1.Text <> "" Or Me.ComboBox5.Text = "" Then
+        ElseIf Me.TextBox1.Text <> "" And Me.ComboBox5.Text = "" Then
             t_s01 = "مجموعة"
             b_s01 = Me.TextBox1.Text
             b_s02 = ""
@@ -274,13 +273,15 @@ Partial Public Class Form106
             Dim r_count As Integer = ds.Tables(0).Rows.Count - 1
             ' r_count = 0 means exactly one row was found. With zero rows or several, the file is
             ' used.
+            Dim oldImage As Image = PictureBox1.Image
             If r_count = 0 Then
                 Dim arrImage As Byte() = CType(ds.Tables(0).Rows(r_count).Item("photo"), Byte())
                 Dim ms As New IO.MemoryStream(arrImage)
                 PictureBox1.Image = System.Drawing.Image.FromStream(ms)
             Else
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Dim MS1 As New IO.MemoryStream()
             ' Re-encodes the displayed image in its own format, so the stored bytes come from
@@ -294,8 +295,11 @@ Partial Public Class Form106
             Dim cmd31 As New SqlCommand(InQuery31, con1)
             cmd31.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = arrImage1
             con1.Open()
-            cmd31.ExecuteNonQuery()
-            con1.Close()
+            Try
+                cmd31.ExecuteNonQuery()
+            Finally
+                con1.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2797")
         End Try
