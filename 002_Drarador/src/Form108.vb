@@ -78,8 +78,8 @@ Public Class Form108
             m400 = DateTimePicker1.Value.Minute
             h400 = DateTimePicker1.Value.Hour
             For_time(h400, m400)
-            ' time_d is set only here. It is the time written into every log row by arsal_sms,
-            ' including sends made later from the button.
+            ' time_d is the time written into every log row by arsal_sms. The send button sets it
+            ' again before its own sends.
             time_d = Tdatet
             ToolStrip1.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
             ListView1.Items.Clear()
@@ -203,9 +203,13 @@ Public Class Form108
             ' characters give 2.14 and count as 3, while 140 characters count as 2.
             txt_sms_l1 = txt_sms_l1 / 70
             txt_sms_l = Math.Ceiling(txt_sms_l1)
-            ' Navigate returns before the page loads, so the log rows and flags below are written
-            ' without reading the gateway's reply. Only Timer1_Tick looks at the returned text.
+            ' The page is waited for, at most 30 seconds, but the log rows and flags below are
+            ' written without reading the gateway's reply. Only Timer1_Tick looks at the returned text.
             WebBrowser1.Navigate(urlll)
+            Dim wait_end As Date = Now.AddSeconds(30)
+            Do While (WebBrowser1.IsBusy OrElse WebBrowser1.ReadyState <> WebBrowserReadyState.Complete) AndAlso Now < wait_end
+                Application.DoEvents()
+            Loop
 
             insert_record1(acc_num, "1", "ارسال", 0, txt_sms_l, miladi_date, "Send", Hijri_date, user_name, "", "", "", "", "", "", "", "", "", "", "", "")
             ' The log table named by acc_num1 is kept at about a thousand rows. kk2 is the row
@@ -225,13 +229,13 @@ Public Class Form108
             ' rather than its hex form, together with the part count.
             insert_record1(acc_num1, "1", miladi_date, t1, msms, time_d, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
             If t4 = 1 Then
-                update_upr("drarador012", "taa71", 1)
+                update_sent("taa71", t5)
                 ' Load reads rsend only after this call returns, so setting it here is what makes
                 ' that row show the sent label. If an exception skips this line, the row shows a
                 ' blank status.
                 rsend = 1
             ElseIf t4 = 2 Then
-                update_upr("drarador012", "taa72", 1)
+                update_sent("taa72", t5)
                 ' rsend1 plays the same part for renewal rows in the second pass of Load.
                 rsend1 = 1
             End If
@@ -242,6 +246,20 @@ Public Class Form108
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3095")
+        End Try
+    End Sub
+    Private Sub update_sent(ByVal col As String, ByVal contract As String)
+        Dim con As New SqlConnection(CSUD)
+        Try
+            Dim cmd As New SqlCommand("update drarador012 set " & col & " = @t2 where taa01 = @taa01", con)
+            cmd.Parameters.AddWithValue("@t2", "1")
+            cmd.Parameters.AddWithValue("@taa01", If(contract, ""))
+            con.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3092")
+        Finally
+            con.Close()
         End Try
     End Sub
     ''' <summary>
@@ -545,7 +563,7 @@ Public Class Form108
                     data_row3("taa21"), data_row3("taa22"), data_row3("taa23"), data_row3("taa24"), data_row3("taa25"), data_row3("taa26"), data_row3("taa27"), data_row3("taa28"), data_row3("taa29"), data_row3("taa30"),
                     data_row3("taa31"), data_row3("taa32"), data_row3("taa33"), data_row3("taa34"), data_row3("taa35"), data_row3("taa36"), data_row3("taa37"), data_row3("taa38"), data_row3("taa39"), tarkhname,
                     data_row3("taa41"), data_row3("taa42"), data_row3("taa43"), data_row3("taa44"), data_row3("taa45"),
-                    f_name1, f_name2, f_name3, f_name4, f_name5, f_name6, f_name8, f_name8, f_name9, f_name10, bas42, data_row2("taa10"), data_row2("taa07"),
+                    f_name1, f_name2, f_name3, f_name4, f_name5, f_name6, f_name7, f_name8, f_name9, f_name10, bas42, data_row2("taa10"), data_row2("taa07"),
                     "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", "",
@@ -563,7 +581,7 @@ Public Class Form108
                     "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", tarkhname,
                     "", "", "", "", "",
-                    f_name1, f_name2, f_name3, f_name4, f_name5, f_name6, f_name8, f_name8, f_name9, f_name10, bas42, data_row2("taa10"), data_row2("taa07"),
+                    f_name1, f_name2, f_name3, f_name4, f_name5, f_name6, f_name7, f_name8, f_name9, f_name10, bas42, data_row2("taa10"), data_row2("taa07"),
                     "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", "",
                     "", "", "", "", "", "", "", "", "", "",
@@ -671,17 +689,19 @@ Public Class Form108
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk4 As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImg As Image = PictureBox1.Image
             If kk4 = 0 Then
                 Dim img1() As Byte = data_set4.Tables(0).Rows(kk4)("photo")
                 Dim ms1 As New MemoryStream(img1)
                 PictureBox1.Image = Image.FromStream(ms1)
             Else
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' The image is encoded again in its own format before it is stored.
             Dim ms As New MemoryStream()
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim data As Byte() = ms.GetBuffer()
+            Dim data As Byte() = ms.ToArray()
             ms.Close()
             Dim oCon_img As SqlClient.SqlConnection = New SqlClient.SqlConnection(CSUD)
             Dim oCom As New SqlClient.SqlCommand
@@ -711,6 +731,7 @@ Public Class Form108
             h400 = DateTimePicker1.Value.Hour
             For_time(h400, m400)
             Dim timT As String = Tdatet
+            time_d = timT
             Chk_sms_acc()
             For i = 0 To ListView1.Items.Count - 1
                 If ListView1.Items(i).Checked Then
@@ -730,8 +751,8 @@ Public Class Form108
                     ElseIf f1 = "تجديد عقد" Then
                         Chk_sms_change()
                         If bllance_sms = 1 Then
-                            ' The date passed is cell 9, which holds taa34 for both kinds of row.
-                            arsal_sms(f2, f10, "", 2, f11)
+                            ' The date passed is cell 10, which holds taa15.
+                            arsal_sms(f2, ListView1.Items(i).SubItems(10).Text.Trim, "", 2, f11)
                         End If
                     End If
 
