@@ -35,6 +35,7 @@ Public Class Form109
     Dim li As String
     Dim name_109 As String
     Dim o_name_109 As String
+    Dim save_failed As Boolean
 
     ''' <summary>
     ''' Saving and browsing overwrite the shared settings with the values of whichever user was
@@ -54,6 +55,18 @@ Public Class Form109
             If kk5 >= "0" Then
                 data_row5 = data_set5.Tables(0).Rows(kk5)
                 bas655 = data_row5("bas655")
+            End If
+
+            strSQL3 = "select * from basics2 where uname = @uname"
+            data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@uname", If(user_name, ""))
+            data_set3 = New DataSet
+            data_adapter3.Fill(data_set3)
+            kk3 = data_set3.Tables(0).Rows.Count - 1
+            If kk3 >= "0" Then
+                data_row3 = data_set3.Tables(0).Rows(kk3)
+                bas678 = data_row3("bas678")
+                bas679 = data_row3("bas679")
             End If
 
             strSQL4 = "select * from basics where uname = @uname"
@@ -86,6 +99,7 @@ Public Class Form109
                 bas86 = data_row4("bas86")
                 bas90 = data_row4("bas90")
                 pay_note = data_row4("pay_note")
+                bas22 = data_row4("bas22")
 
                 dai_box = data_row4("dai_box")
                 dai_nam = data_row4("dai_nam")
@@ -243,6 +257,7 @@ Public Class Form109
             SaveCmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A2668")
+            save_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
@@ -256,8 +271,9 @@ Public Class Form109
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Try
             Dim ee As String
-            ' With no user selected, ee is Nothing and the updates match uname = ''.
-            ee = ListBox1.SelectedItem
+            ' ee is the user last loaded by ListBox1_Click; with none loaded it is Nothing and the
+            ' updates match uname = ''.
+            ee = name_109
 
             rsbashow = ComboBox7.Text
             If CheckBox12.Checked = True Then
@@ -414,14 +430,18 @@ Public Class Form109
             bal_note = TextBox8.Text.Trim
             ' Argument order must follow the @t numbering. For example, bas85 is the 25th value,
             ' so it goes to @t25, which is the bas85 column.
+            save_failed = False
             update_record6("basics", ee, get_box, get_nam, get_num, get_exbal, get_nobal, get_note, pay_box, pay_nam, _
                                  pay_num, pay_exbal, pay_nobal, pay_note, dai_box, dai_nam, dai_num, dai_exbal, dai_nobal, dai_note, bal_box, bal_nam, _
                                 bal_num, bal_exbal, bal_nobal, bal_note, bas85, bas86, bas89, bas90, bas139, rsbashow, rsdnshow, rspshow.Trim, bas22)
             ' Each update helper opens its own connection and reports its own error without
-            ' rethrowing. One of them can therefore fail while the others are written, and the
-            ' success message below still appears.
+            ' rethrowing, setting save_failed. Saving stops at the first failure, so earlier
+            ' writes stay and the success message below does not appear.
+            If save_failed Then Exit Sub
             update_record7("basics1", "bas655", bas655, "", "", "", "", "uname", ee)
+            If save_failed Then Exit Sub
             update_record8("basics2", "uname", ee, "bas678", bas678, "bas679", bas679)
+            If save_failed Then Exit Sub
             MsgBox("لقد تم حفظ التعديلات الحالية بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
         Catch ex As Exception
@@ -447,6 +467,7 @@ Public Class Form109
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A4909")
+            save_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
@@ -470,6 +491,7 @@ Public Class Form109
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A5064")
+            save_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
