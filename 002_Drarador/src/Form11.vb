@@ -59,6 +59,10 @@ Public Class Form11
     ''' </summary>
     Dim cr11 As Integer
     Dim dtte1 As String
+    ''' <summary>
+    ''' While set, insert_record001 and delet_record1 run on this transaction's connection.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
     Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
         Me.Close()
     End Sub
@@ -472,13 +476,18 @@ Public Class Form11
         End Try
     End Sub
     Sub saave()
+        Dim cn As New SqlConnection(CSUD)
         Try
+            cn.Open()
+            sqlTrans = cn.BeginTransaction(IsolationLevel.Serializable)
 
             ' The number is computed again at save time as the highest taa01 + 1, and bba is not
             ' used. If another card was added after the form was cleared, the stored number
             ' differs from the one shown.
+            ' Serializable keeps the read's rows locked until the rows below are committed, so of
+            ' two saves that read the same number at once, one fails and is rolled back.
             strSQL2 = "select top 1 * from drarador37 order by taa01 DESC"
-            data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
+            data_adapter2 = New SqlDataAdapter(New SqlCommand(strSQL2, cn, sqlTrans))
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
@@ -500,9 +509,15 @@ Public Class Form11
                                                                                 dtte1, "2", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             Next
 
+            sqlTrans.Commit()
+            sqlTrans = Nothing
             MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "تنبيه")
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then sqlTrans.Rollback()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4208")
+        Finally
+            sqlTrans = Nothing
+            cn.Close()
         End Try
     End Sub
     Sub lap_datagridveiw1()
@@ -564,14 +579,21 @@ Public Class Form11
         Next
         Try
 
-            ' Each call opens a new connection, which Finally closes. Errors are shown here and
-            ' not passed back, so the caller's next step still runs.
-            oCmd.Connection.Open()
+            ' Each call opens a new connection, which Finally closes, unless sqlTrans is set, when
+            ' the transaction's connection is used. Errors outside sqlTrans are shown here and not
+            ' passed back, so the caller's next step still runs; inside it they are passed back.
+            If sqlTrans IsNot Nothing Then
+                cmd.Connection = sqlTrans.Connection
+                cmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
 
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
 
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4392")
 
         Finally
@@ -584,7 +606,10 @@ Public Class Form11
 
     '=========================================
     Sub updatee(ByVal t1 As Integer)
+        Dim cn As New SqlConnection(CSUD)
         Try
+            cn.Open()
+            sqlTrans = cn.BeginTransaction()
             ' An update deletes every row with this card number and then inserts the header and
             ' contact rows again under the same number. Contacts removed from the grid therefore
             ' disappear, and the number is kept. The creator shown in ToolStripLabel4 is written
@@ -598,10 +623,16 @@ Public Class Form11
                 Call insert_record001("drarador37", t1, "", "", TextBox9.Text.Trim, ComboBox12.Text.Trim, DataGridView1.Rows(i).Cells("Column2").Value, DataGridView1.Rows(i).Cells("Column1").Value, DataGridView1.Rows(i).Cells("Column3").Value, TextBox8.Text.Trim, ComboBox13.Text.Trim, ComboBox14.Text.Trim, ComboBox1.Text.Trim, ComboBox2.Text.Trim, TextBox10.Text.Trim, TextBox12.Text.Trim, TextBox21.Text.Trim, TextBox3.Text.Trim, TextBox17.Text.Trim, DataGridView1.Rows(i).Cells("Column12").Value, DataGridView1.Rows(i).Cells("Column13").Value, TextBox2.Text.Trim, ComboBox18.Text.Trim, ComboBox19.Text.Trim, TextBox37.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox6.Text.Trim, ComboBox5.Text.Trim,
                                                                                    dtte1, "2", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             Next
+            sqlTrans.Commit()
+            sqlTrans = Nothing
             ToolStripLabel9.Text = user_name
             MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "تنبيه")
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then sqlTrans.Rollback()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4211")
+        Finally
+            sqlTrans = Nothing
+            cn.Close()
         End Try
     End Sub
     Sub update_record42(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String,
@@ -675,12 +706,18 @@ Public Class Form11
         cmd.Parameters.AddWithValue("@t2", If(t2, ""))
         Try
 
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                cmd.Connection = sqlTrans.Connection
+                cmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
 
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
 
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4210")
 
         Finally
