@@ -468,9 +468,12 @@ Public Class Form111
 
                     End Select
                     cmd.Parameters.AddWithValue("@txt", mat_name)
-                    sql.Open()
-                    cmd.ExecuteNonQuery()
-                    sql.Close()
+                    Try
+                        sql.Open()
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        sql.Close()
+                    End Try
                 End If
             Else
                 If pi8 <> Nothing Then
@@ -491,9 +494,12 @@ Public Class Form111
                             cmd.Parameters.Add(myParametr)
                     End Select
                     cmd.Parameters.AddWithValue("@txt", mat_name)
-                    sql.Open()
-                    cmd.ExecuteNonQuery()
-                    sql.Close()
+                    Try
+                        sql.Open()
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        sql.Close()
+                    End Try
                 End If
             End If
 
@@ -746,7 +752,7 @@ Public Class Form111
                                   t71, t72, t73, t74, t75, t76, t77, t78, t79, t80,
                                   t81, t82, t83, t84, t85, t86, t87, t88, t89, t90,
                                   t91, t92, t93, t94, t95, t96, t97, t98, t99, t100,
-                                  t101, t102, t103, t104, t105, t106, t107, t108, t109, t100,
+                                  t101, t102, t103, t104, t105, t106, t107, t108, t109, t110,
                                   t111, t112, t113, t114, t115, t116, t117, t118, t119, t120,
                                   t121, t122, t123, t124, t125, t126, t127, t128, t129, t130,
                                   t131, t132, t133, t134, t135, t136, t137, t138, t139, t140}
