@@ -388,6 +388,7 @@ Partial Public Class Form113
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1052")
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -420,6 +421,7 @@ Partial Public Class Form113
             data_adapter.Fill(data_set)
             ' If several accounts share the name, the last row returned is used.
             rw = data_set.Tables(0).Rows.Count - 1
+            data_row = Nothing
 
 
             data_row = data_set.Tables(0).Rows(rw)
