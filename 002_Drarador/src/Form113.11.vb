@@ -373,7 +373,7 @@ Partial Public Class Form113
                         If cuti = 0 Then
                             nt = cutnum(xx8)
                             If nt = "st" Then
-                                cuti = 7
+                                cuti = 8
                             Else
                                 cuti = 0
                             End If
@@ -423,7 +423,7 @@ Partial Public Class Form113
                             ' carried like a number. For example, "129" gives "130", "199" gives
                             ' "200", and "999" gives "1000".
                             If cuti = 0 Then
-                                If xx2 < 9 And xx1 < 9 Then
+                                If xx2 <= 9 And xx1 < 9 Then
                                     new_id1 = xx2 + Chr(AscW(xx1) + 1) + "0"
                                 ElseIf xx2 < 9 And xx1 = 9 Then
                                     new_id1 = Chr(AscW(xx2) + 1) + "00"
@@ -590,7 +590,7 @@ Partial Public Class Form113
                                 ElseIf xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "1000000"
+                                    new_id1 = vln + "100000"
                                 End If
                             End If
                         ElseIf xxx = 7 Then
@@ -654,29 +654,29 @@ Partial Public Class Form113
                                 ElseIf xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "1000000"
+                                    new_id1 = vln + "100000"
                                 End If
                             ElseIf cuti = 6 Then
                                 vln = lnumbr.Substring(0, lnumbr.Length - cuti)
                                 If xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
-                                    new_id1 = vln + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
+                                    new_id1 = vln + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
-                                    new_id1 = vln + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
+                                    new_id1 = vln + xx5 + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + xx4 + Chr(AscW(xx3) + 1) + "000"
+                                    new_id1 = vln + xx5 + xx4 + Chr(AscW(xx3) + 1) + "000"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
+                                    new_id1 = vln + xx5 + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + Chr(AscW(xx5) + 1) + "0000"
+                                    new_id1 = vln + Chr(AscW(xx5) + 1) + "00000"
                                 ElseIf xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "10000000"
+                                    new_id1 = vln + "1000000"
                                 End If
                             End If
                         ElseIf xxx = 8 Then
                             ' For eight characters, lnumbr.Length - 8 is 0, so vln is the empty
                             ' string here. The result then consists of the rebuilt digits only.
                             If cuti = 0 Then
-                                If xx7 <= 9 And xx6 <= 9 And xx5 <= 9 And xx4 <= 9 And xx3 <= 9 And xx2 <= 9 And xx1 <= 9 Then
+                                If xx7 <= 9 And xx6 <= 9 And xx5 <= 9 And xx4 <= 9 And xx3 <= 9 And xx2 <= 9 And xx1 < 9 Then
                                     vln = lnumbr.Substring(0, lnumbr.Length - 8)
                                     new_id1 = xx7 + xx6 + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
                                     new_id1 = vln + new_id1
@@ -736,22 +736,22 @@ Partial Public Class Form113
                                 ElseIf xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "1000000"
+                                    new_id1 = vln + "100000"
                                 End If
                             ElseIf cuti = 6 Then
                                 vln = lnumbr.Substring(0, lnumbr.Length - cuti)
                                 If xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
-                                    new_id1 = vln + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
+                                    new_id1 = vln + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
-                                    new_id1 = vln + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
+                                    new_id1 = vln + xx5 + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + xx4 + Chr(AscW(xx3) + 1) + "000"
+                                    new_id1 = vln + xx5 + xx4 + Chr(AscW(xx3) + 1) + "000"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
+                                    new_id1 = vln + xx5 + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + Chr(AscW(xx5) + 1) + "0000"
+                                    new_id1 = vln + Chr(AscW(xx5) + 1) + "00000"
                                 ElseIf xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "10000000"
+                                    new_id1 = vln + "1000000"
                                 End If
                             ElseIf cuti = 7 Then
                                 vln = lnumbr.Substring(0, lnumbr.Length - cuti)
@@ -776,25 +776,25 @@ Partial Public Class Form113
                             ' only. This matches the eight positions scanned above.
                             If cuti = 0 Then
 
-                                vln = lnumbr.Substring(0, lnumbr.Length - cuti)
+                                vln = lnumbr.Substring(0, lnumbr.Length - 9)
                                 If xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
-                                    new_id1 = xx8 + xx7 + xx6 + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
-                                ElseIf xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 <= 9 Then
-                                    new_id1 = xx8 + xx7 + xx6 + xx5 + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
+                                    new_id1 = vln + xx8 + xx7 + xx6 + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
                                 ElseIf xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
-                                    new_id1 = xx8 + xx7 + xx6 + xx5 + xx4 + Chr(AscW(xx3) + 1) + "000"
+                                    new_id1 = vln + xx8 + xx7 + xx6 + xx5 + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
                                 ElseIf xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = xx8 + xx7 + xx6 + xx5 + Chr(AscW(xx4) + 1) + "0000"
+                                    new_id1 = vln + xx8 + xx7 + xx6 + xx5 + xx4 + Chr(AscW(xx3) + 1) + "000"
                                 ElseIf xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = xx8 + xx7 + xx6 + Chr(AscW(xx5) + 1) + "00000"
+                                    new_id1 = vln + xx8 + xx7 + xx6 + xx5 + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = xx8 + xx7 + Chr(AscW(xx6) + 1) + "000000"
+                                    new_id1 = vln + xx8 + xx7 + xx6 + Chr(AscW(xx5) + 1) + "00000"
                                 ElseIf xx8 < 9 And xx7 < 9 And xx6 < 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = xx8 + Chr(AscW(xx7) + 1) + "0000000"
+                                    new_id1 = vln + xx8 + xx7 + Chr(AscW(xx6) + 1) + "000000"
                                 ElseIf xx8 < 9 And xx7 < 9 And xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = Chr(AscW(xx8) + 1) + "00000000"
+                                    new_id1 = vln + xx8 + Chr(AscW(xx7) + 1) + "0000000"
                                 ElseIf xx8 < 9 And xx7 = 9 And xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = "1000000000"
+                                    new_id1 = vln + Chr(AscW(xx8) + 1) + "00000000"
+                                ElseIf xx8 = 9 And xx7 = 9 And xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + "1000000000"
                                 End If
                             ElseIf cuti = 1 Then
                                 vln = lnumbr.Substring(0, lnumbr.Length - cuti)
@@ -837,22 +837,22 @@ Partial Public Class Form113
                                 ElseIf xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "1000000"
+                                    new_id1 = vln + "100000"
                                 End If
                             ElseIf cuti = 6 Then
                                 vln = lnumbr.Substring(0, lnumbr.Length - cuti)
                                 If xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
-                                    new_id1 = vln + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
+                                    new_id1 = vln + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
-                                    new_id1 = vln + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
+                                    new_id1 = vln + xx5 + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + xx4 + Chr(AscW(xx3) + 1) + "000"
+                                    new_id1 = vln + xx5 + xx4 + Chr(AscW(xx3) + 1) + "000"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + Chr(AscW(xx4) + 1) + "0000"
+                                    new_id1 = vln + xx5 + Chr(AscW(xx4) + 1) + "0000"
                                 ElseIf xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + Chr(AscW(xx5) + 1) + "0000"
+                                    new_id1 = vln + Chr(AscW(xx5) + 1) + "00000"
                                 ElseIf xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = vln + "10000000"
+                                    new_id1 = vln + "1000000"
                                 End If
                             ElseIf cuti = 7 Then
                                 vln = lnumbr.Substring(0, lnumbr.Length - cuti)
@@ -871,14 +871,39 @@ Partial Public Class Form113
                                 ElseIf xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = vln + "10000000"
                                 End If
+                            ElseIf cuti = 8 Then
+                                vln = lnumbr.Substring(0, lnumbr.Length - cuti)
+                                If xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
+                                    new_id1 = vln + xx7 + xx6 + xx5 + xx4 + xx3 + xx2 + Chr(AscW(xx1) + 1) + "0"
+                                ElseIf xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
+                                    new_id1 = vln + xx7 + xx6 + xx5 + xx4 + xx3 + Chr(AscW(xx2) + 1) + "00"
+                                ElseIf xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + xx7 + xx6 + xx5 + xx4 + Chr(AscW(xx3) + 1) + "000"
+                                ElseIf xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + xx7 + xx6 + xx5 + Chr(AscW(xx4) + 1) + "0000"
+                                ElseIf xx6 < 9 And xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + xx7 + xx6 + Chr(AscW(xx5) + 1) + "00000"
+                                ElseIf xx6 < 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + xx7 + Chr(AscW(xx6) + 1) + "000000"
+                                ElseIf xx7 < 9 And xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + Chr(AscW(xx7) + 1) + "0000000"
+                                ElseIf xx7 = 9 And xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
+                                    new_id1 = vln + "100000000"
+                                End If
                             End If
                         End If
                     End If
                 Else
                     ' When the last character is not "9", only that character moves up by one code
-                    ' point and the rest is kept. For example, "C05" gives "C06" and "C0A" gives
-                    ' "C0B".
-                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) + Chr(AscW(xx) + 1)
+                    ' point and the rest is kept; a final "z" or "Z" becomes "aa" or "AA" instead.
+                    ' For example, "C05" gives "C06" and "C0A" gives "C0B".
+                    If xx = "z" Then
+                        new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) + "aa"
+                    ElseIf xx = "Z" Then
+                        new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) + "AA"
+                    Else
+                        new_id1 = lnumbr.Substring(0, lnumbr.Length - 1) + Chr(AscW(xx) + 1)
+                    End If
                 End If
             End If
             ' The same value stays in new_id1 after the call, so code reading that member sees the
