@@ -541,9 +541,9 @@ Partial Public Class Form113
 
                 Next
 
-                ListBox1.Visible = True
-                ListBox1.BringToFront()
-                ListBox1.Focus()
+                ListBox2.Visible = True
+                ListBox2.BringToFront()
+                ListBox2.Focus()
 
             Else
                 ListBox1.Visible = False
