@@ -84,13 +84,13 @@ Partial Public Class Form113
                 ' whole export with a message, and rows already inserted are left in place. Any
                 ' other non-blank code leaves dd unchanged, so that row carries the previous row's
                 ' label.
-                If data_row3("aend") = "1" Then
+                If data_row3("aend").ToString = "1" Then
                     dd = "ميزانية"
-                ElseIf data_row3("aend") = "2" Then
+                ElseIf data_row3("aend").ToString = "2" Then
                     dd = "أرباح وخسائر"
-                ElseIf data_row3("aend") = "3" Then
+                ElseIf data_row3("aend").ToString = "3" Then
                     dd = "متاجرة"
-                ElseIf data_row3("aend") = "4" Then
+                ElseIf data_row3("aend").ToString = "4" Then
                     dd = "تصنيع"
                 ElseIf data_row3("aend").ToString.Trim = "" Then
                     MsgBox("الرجاء التحقق من الحساب الخنامي للحساب " & data_row3("aname"), MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
