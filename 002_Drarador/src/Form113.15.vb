@@ -32,6 +32,8 @@ Partial Public Class Form113
 
             If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
                 sourcename = OpenFileDialog1.FileName
+            Else
+                Exit Sub
             End If
 
 
@@ -180,8 +182,7 @@ Partial Public Class Form113
                     nhn = 0
                 End If
                 perhas = 0
-                ' A label that matches none of these leaves nemser with the value the previous row
-                ' set.
+                ' A label that matches none of these leaves nemser empty.
                 If pri = "مستهلك" Then
                     nemser = "0"
                 ElseIf pri = "مفرق" Then
@@ -204,6 +205,8 @@ Partial Public Class Form113
                     nemser = "9"
                 ElseIf pri = "افتراضي الفاتورة" Then
                     nemser = "10"
+                Else
+                    nemser = ""
                 End If
                 chh2 = "1"
 
@@ -234,8 +237,7 @@ Partial Public Class Form113
                 dataname = tbname.Substring(0, 1)
 
 
-                ' An unmatched closing-account label likewise leaves end_acc at its previous
-                ' value.
+                ' An unmatched closing-account label sets end_acc to 0.
                 end_acc1 = typee
                 If end_acc1 = "ميزانية" Or end_acc1 = "Balance" Then
                     end_acc = 1
@@ -245,6 +247,8 @@ Partial Public Class Form113
                     end_acc = 3
                 ElseIf end_acc1 = "تصنيع" Or end_acc1 = "Manufacturing" Then
                     end_acc = 4
+                Else
+                    end_acc = 0
                 End If
 
                 ' A failure here shows a message and moves on to the next row. Rows already
