@@ -128,6 +128,7 @@ Partial Public Class Form113
         mySQL = "select * from " & names
         Dim cn1 As New SqlConnection(CSUD)
         cn1.Open()
+        cn1.Close()
         Dim dadpt As New SqlDataAdapter(mySQL, CSUD)
         dsAccounts = New DataSet
         dadpt.Fill(dsAccounts)  ' تنفيذ الأمر
@@ -156,6 +157,7 @@ Partial Public Class Form113
         mySQL = "select * from addres where acom = @acom"
         Dim cn1 As New SqlConnection(CSUD)
         cn1.Open()
+        cn1.Close()
         Dim dadpt As New SqlDataAdapter(mySQL, CSUD)
         dadpt.SelectCommand.Parameters.AddWithValue("@acom", If(names, ""))
         dsAccounts = New DataSet
