@@ -51,12 +51,12 @@ Partial Public Class Form113
             ' six characters, so Substring(6, n) reads the first n characters of the kind. For
             ' example, "إظهار قيد 12" gives Substring(6, 3) = "قيد". Branches are tried in order,
             ' so a kind whose first letters equal an earlier branch's text opens that earlier
-            ' form.
+            ' form, except that "قبض قسط" is passed over by the "قبض" branch.
             If ToolStripMenuItem6.Text.Substring(6, 3) = "دفع" Then
                 number = DataGridView1.Item(6, rowselect).Value.ToString
                 Dim AFGR As New Form6
                 AFGR.Show()
-            ElseIf ToolStripMenuItem6.Text.Substring(6, 3) = "قبض" Then
+            ElseIf ToolStripMenuItem6.Text.Substring(6, 3) = "قبض" AndAlso Not ToolStripMenuItem6.Text.Substring(6).StartsWith("قبض قسط") Then
                 number = DataGridView1.Item(6, rowselect).Value.ToString
                 Dim AFGR As New Form8
                 AFGR.Show()
@@ -65,7 +65,7 @@ Partial Public Class Form113
                 Dim AFGR As New Form120
                 AFGR.Show()
             ElseIf ToolStripMenuItem6.Text.Substring(6, 7) = "قبض قسط" Then
-                number = DataGridView1.Item(6, rowselect).ToString
+                number = DataGridView1.Item(6, rowselect).Value.ToString
                 Dim f As New Form90
                 f.Show()
             ElseIf ToolStripMenuItem6.Text.Substring(6, 5) = "يومية" Then
