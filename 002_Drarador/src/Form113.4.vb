@@ -80,7 +80,7 @@ Partial Public Class Form113
 
         Dim strSQL As String
 
-        strSQL = "update " & table_name & " set anumber = @t2,aname = @t3, aprim = @t4, acom = @t5, fraction = @t6, chek = @t7, comp = @t8, head = @t9, emp1 = @t10, emp2 = @t11, phon1 = @t12, phon2 = @t13, phon3 = @t14, phon4 = @t15, fax1 = @t1, fax2 = @t17, mob1 = @t18, mob2 = @t19, mob3 = @t20, webs = @t21, email1 = @t22, addr = @t23, box = @t24, note = @t25 where serial = @t1"
+        strSQL = "update " & table_name & " set anumber = @t2,aname = @t3, aprim = @t4, acom = @t5, fraction = @t6, chek = @t7, comp = @t8, head = @t9, emp1 = @t10, emp2 = @t11, phon1 = @t12, phon2 = @t13, phon3 = @t14, phon4 = @t15, fax1 = @t16, fax2 = @t17, mob1 = @t18, mob2 = @t19, mob3 = @t20, webs = @t21, email1 = @t22, addr = @t23, box = @t24, note = @t25 where serial = @t1"
 
         Dim myCmd As New SqlCommand(strSQL, oCmd.Connection)
         myCmd.Parameters.AddWithValue("@t2", If(t2, ""))
@@ -97,6 +97,7 @@ Partial Public Class Form113
         myCmd.Parameters.AddWithValue("@t13", If(t13, ""))
         myCmd.Parameters.AddWithValue("@t14", If(t14, ""))
         myCmd.Parameters.AddWithValue("@t15", If(t15, ""))
+        myCmd.Parameters.AddWithValue("@t16", If(t16, ""))
         myCmd.Parameters.AddWithValue("@t1", CStr(t1))
         myCmd.Parameters.AddWithValue("@t17", If(t17, ""))
         myCmd.Parameters.AddWithValue("@t18", If(t18, ""))
