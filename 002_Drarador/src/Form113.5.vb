@@ -319,10 +319,6 @@ Partial Public Class Form113
             data_adapter.SelectCommand.Parameters.AddWithValue("@old", If(old, ""))
             data_set = New DataSet()
             data_adapter.Fill(data_set)
-            If data_set.Tables(0).Rows.Count - 1 < 0 Then
-                Exit Sub
-            End If
-
             For k = 0 To data_set.Tables(0).Rows.Count - 1
                 data_row = data_set.Tables(0).Rows(k)
                 ser = data_row("serial")
