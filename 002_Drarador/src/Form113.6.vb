@@ -48,11 +48,9 @@ Partial Public Class Form113
             Dim kk3 As Integer = ds3.Tables(0).Rows.Count - 1
             Dim i3 As Integer
             Dim serial3 As Integer
-            ' If no row has taa02 equal to old, the method returns here and the taa12, taa16 and
-            ' taa26 passes never run.
-            If kk3 < 0 Then
-                Exit Sub
-            Else
+            ' If no row has taa02 equal to old, the taa02 pass changes nothing and the taa12,
+            ' taa16 and taa26 passes still run.
+            If kk3 >= 0 Then
                 For i3 = 0 To kk3
                     data_row = ds3.Tables(0).Rows(i3)
                     serial3 = data_row("serial")
@@ -275,7 +273,7 @@ aa:
 
         ' Resets the entry fields for a new account. Numeric boxes go back to "0", the radio
         ' buttons are cleared, the date is set to today and only Column4 is hidden.
-        Dim nd As TreeNode = (TreeView1.Nodes(0))
+        Dim nd As TreeNode = If(TreeView1.Nodes.Count > 0, TreeView1.Nodes(0), Nothing)
         If nd IsNot Nothing Then
             nd.EnsureVisible()
             TextBox2.Text = ""
@@ -322,6 +320,7 @@ aa:
             data_adapter5.Fill(data_set5, "treetable")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1589")
+            Exit Sub
         End Try
         Dim k As Integer
         For k = 0 To data_set5.Tables("treetable").Rows.Count - 1
@@ -537,13 +536,13 @@ aa:
                 ' sfraction must run first because update_record4 reads des and level1, which it
                 ' sets. The next row overwrites both values.
                 sfraction(dad, cfnumber1)
-                update_record4("treetable", dad, des, level1, cfnumber)
+                If des <> "0" Then update_record4("treetable", dad, des, level1, cfnumber)
 
             ElseIf ccc = 2 Then
                 cff = data_row("aprim").ToString
                 sfraction(cff, cfnumber1)
 
-                update_record4("treetable", cff, des, level1, cfnumber)
+                If des <> "0" Then update_record4("treetable", cff, des, level1, cfnumber)
             End If
 
         Next kk4
