@@ -75,9 +75,10 @@ Partial Public Class Form113
                     oname_a = data_row12.Item("aname")
 
                 Else
-                    ' Execution goes on after this message, and the lines below read data_row12 as
-                    ' it currently stands.
+                    ' The handler stops after this message, so the form is not filled from
+                    ' another account's row.
                     MsgBox("الرجاء التحقق من اسم الحساب غير موجود", 64 + 524288, "تنبيه")
+                    Exit Sub
                 End If
             Catch ex As Exception
                 lod_date = ""
