@@ -259,12 +259,12 @@ Partial Public Class Form113
                 Exit Sub
             End If
 
+            ' This runs before namedd is built, so the saved names use the filtered text.
+            chek_name(TextBox2.Text.Trim)
             ' An empty TextBox4 takes the name, so namedd_e always has a value.
             If TextBox4.Text.Trim = "" Then
                 TextBox4.Text = TextBox2.Text.Trim
             End If
-            ' This runs before namedd is built, so the saved names use the filtered text.
-            chek_name(TextBox2.Text.Trim)
             new_namedd = TextBox1.Text.Trim & " " & TextBox2.Text.Trim & " " & TextBox4.Text.Trim
             ' Example: name "Cash" and code "101" give "Cash  -101", with two spaces. TextBox3 is
             ' compared in this same form, which blocks choosing the account itself as its parent.
@@ -535,8 +535,6 @@ Partial Public Class Form113
             oCmd10.Parameters.AddWithValue("@pw", If(tt2, ""))
             oCmd.Connection.Open()
             oCmd10.ExecuteNonQuery()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A5400")
         Finally
             ' The connection is closed even when the update fails.
             oCmd.Connection.Close()
