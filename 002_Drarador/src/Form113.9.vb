@@ -54,7 +54,7 @@ Partial Public Class Form113
             End If
 
             ' This save has its own handler. If it fails, message A1612 is shown and the address,
-            ' rename and tree steps still run.
+            ' rename and tree steps do not run.
             Try
 
                 ' acom is rebuilt here in the same "name  -number" format as namedd. Later lookups
@@ -79,6 +79,7 @@ Partial Public Class Form113
 
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1612")
+                Exit Sub
             End Try
 
             ProgressBar1.Value = 45
