@@ -158,6 +158,32 @@ Public Class SalesTests
         Assert.True(Val(row.Cells(4).Value) > 0, String.Join(" // ", boxes.Texts))
     End Sub
 
+    ' Stores > Items surplus: an assembled item (mchek 4), which the report's item search offers, is listed under its
+    ' own code (the report read only mchek 1 and listed a blank code).
+    <Fact>
+    Public Sub TheSurplusReportListsAnAssembledItem()
+        If Rows("select * from treetable1 where mnumber = 'B23K'").Count = 0 Then
+            Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202"))
+            Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+            Application.DoEvents()
+            Tool(card, "ToolStripButton6").PerformClick()
+            Ctl(Of TextBox)(card, "TextBox19").Text = "B23K" : Ctl(Of TextBox)(card, "TextBox18").Text = "كراس ب23"
+            Ctl(Of RadioButton)(card, "RadioButton2").Checked = True
+            Ctl(Of CheckBox)(card, "CheckBox7").Checked = True
+            Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+            Tool(card, "ToolStripButton7").PerformClick()
+            card.Close()
+        End If
+        Dim report = Open("Form100", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0606"))
+        Ctl(Of TextBox)(report, "TextBox1").Text = "كراس ب23  -B23K"
+        Ctl(Of RadioButton)(report, "RadioButton2").Checked = True
+        Ctl(Of TextBox)(report, "TextBox4").Text = "-2"
+        Ctl(Of RadioButton)(report, "RadioButton5").Checked = True
+        Ctl(Of CheckBox)(report, "CheckBox3").Checked = True
+        Tool(report, "ToolStripButton1").PerformClick()
+        Assert.Equal("B23K", CStr(Ctl(Of DataGridView)(report, "DataGridView1").Rows(0).Cells(0).Value))
+    End Sub
+
     ' Items directory: an item renamed on its card is renamed with no message (the rename wrote into the accounts'
     ' ledgers, which have no material column).
     <Fact>
