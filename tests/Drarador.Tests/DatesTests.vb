@@ -125,6 +125,31 @@ Public Class DatesTests
         End Using
     End Sub
 
+    ' File options (Form10) on a day-first culture, its quarter settings empty: the quarters take their default dates
+    ' and the load goes on to the fields after them (the first quarter's count, 15 as for the other quarters).
+    <Fact>
+    Public Sub FileOptionsOpenWithTheDefaultQuartersOnADayFirstCulture()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim was = {bas654, bas718, bas719, bas721, bas722, bas724, bas725, bas727, bas728}
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                bas654 = "" : bas718 = "" : bas719 = "" : bas721 = "" : bas722 = "" : bas724 = "" : bas725 = "" : bas727 = "" : bas728 = ""
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                Dim options = CType(Open("Form10", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1301")), Form10)
+                Assert.Equal(New Date(Today.Year, 12, 31), options.DateTimePicker9.Value.Date)
+                Assert.Equal("15", options.TextBox6.Text)
+                Assert.Empty(boxes.Texts)
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+                bas654 = was(0) : bas718 = was(1) : bas719 = was(2) : bas721 = was(3) : bas722 = was(4)
+                bas724 = was(5) : bas725 = was(6) : bas727 = was(7) : bas728 = was(8)
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
     Private Shared Function Lists(ledger As Form16, amount As Double) As Boolean
         Return ledger.DataGridView1.Rows.Cast(Of DataGridViewRow)().Any(
             Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) Val(Convert.ToString(c.Value)) = amount))
