@@ -632,14 +632,12 @@ Partial Public Class Form9
                 bc += Val(data_row1("credit"))
             Next
             ' For example, debt rows totalling 900 and credit rows totalling 400 give 500, shown
-            ' in Label18. A result of zero or less shows 00.00 on both labels.
+            ' in Label18. A result below zero shows its size in Label17.
             balance1 = bd - bc
-            If balance1 > 0 Then
+            If balance1 <> 0 Then
                 ' Format returns text that is converted back to Decimal, so the value keeps the
                 ' rounding of the count format.
                 balance1 = Format(balance1, count)
-            Else
-                balance1 = 0
             End If
             If balance1 > 0 Then
                 Label18.Text = balance1
@@ -659,7 +657,7 @@ Partial Public Class Form9
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            If kk2 > 0 Then
+            If kk2 >= 0 Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
                 gdep = data_row2("depo")
                 gkin = data_row2("credeb")
