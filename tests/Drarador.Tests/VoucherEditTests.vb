@@ -81,6 +81,58 @@ Public Class VoucherEditTests
                     End Sub)
     End Sub
 
+    ' Vouchers > journal voucher (Form101): Next from a saved voucher to the following one, whose rank (brank 2) is
+    ' above the user's (1), leaves none of the first voucher's lines in the grid and Edit disabled; they stayed
+    ' there under the new number, and Edit saved them over it.
+    <Fact>
+    Public Sub AJournalVoucherAboveTheUsersRankShowsNoLinesOfThePreviousOne()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2437'").Single()("acom"))
+        Dim b = CStr(Rows("select * from treetable where anumber = '2438'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form101", Sub() ProgramFixture.ClickMenu(f, "ButtonItem92")), Form101)
+                        Dim number = v.TextBox1.Text
+                        For Each note In {"R1", "R2"}
+                            Lines(v, a, b, 0, note)
+                            Click(v.Label20)
+                            v.Button8.PerformClick()
+                            Application.DoEvents()
+                        Next
+                        Exec("update bond4 set brank = '2' where declaration = 'R2'")
+                        v.TextBox1.Text = number
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Click(v.Label14)
+                        Assert.True(CType(v.DataGrid1.DataSource, DataTable).Rows.Count = 0 AndAlso Not v.Label25.Enabled,
+                                    v.TextBox1.Text & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Vouchers > journal voucher (Form101): a line on an account with no credit limit before a line of 100 received
+    ' on an account limited to 50 stops the save at the limit's notice; the first line's zero limit ended the
+    ' check, and the voucher was saved over the second account's limit.
+    <Fact>
+    Public Sub AJournalVoucherOverALaterLinesLimitIsNotSaved()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2437'").Single()("acom"))
+        Dim b = CStr(Rows("select * from treetable where anumber = '2438'").Single()("acom"))
+        Exec("update treetable set depo = '50' where anumber = '2438'")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form101", Sub() ProgramFixture.ClickMenu(f, "ButtonItem92")), Form101)
+                            Lines(v, a, b, 1, "L7")
+                            Click(v.Label20)
+                            v.Button8.PerformClick()
+                            Application.DoEvents()
+                            Assert.True(v.GroupBox10.Visible AndAlso Rows("select * from bond4 where declaration = 'L7'").Count = 0,
+                                        String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            Exec("update treetable set depo = '0' where anumber = '2438'")
+        End Try
+    End Sub
+
     ' Modules > service transactions (Form218) saves its journal (the client 100 against the fees account), then
     ' Vouchers > journal entry (Form120) opens it with "last" without a message, and its save leaves the journal's
     ' lines in bond1 (the load stopped at the NULL note bon26 with A5635, and the save wrote its empty grid over them;
@@ -141,6 +193,28 @@ Public Class VoucherEditTests
         End If
         Return f
     End Function
+
+    ''' <summary>Types two lines of 100 with the note: on a in column first (0 received, 1 paid), on b in the other.</summary>
+    Private Shared Sub Lines(v As Form101, a As String, b As String, first As Integer, note As String)
+        v.DataGrid1.Focus()
+        Application.DoEvents()
+        For Each line In {New With {.Row = 0, .Col = first, .Account = a}, New With {.Row = 1, .Col = 1 - first, .Account = b}}
+            Edit(v.DataGrid1, line.Row, line.Col, "100")
+            Edit(v.DataGrid1, line.Row, 2, bas42)
+            Edit(v.DataGrid1, line.Row, 3, "1")
+            Edit(v.DataGrid1, line.Row, 4, line.Account)
+            Edit(v.DataGrid1, line.Row, 5, note)
+        Next
+        v.DataGrid1.CurrentCell = New DataGridCell(1, 5)
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Exec(sql As String)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
 
     ''' <summary>Types the text into the grid's cell through its edit box, as a user does.</summary>
     Private Shared Sub Edit(g As DataGrid, row As Integer, col As Integer, text As String)
