@@ -238,6 +238,25 @@ Public Class SalesFaultsTests
         Assert.False(boxes.Texts.Any(Function(t) t.Contains("'Decimal'")), String.Join(" // ", boxes.Texts))
     End Sub
 
+    ' The VAT invoice (Form103) with the amount due typed (bas738 "2", as Form72 saves it): an amount under the total
+    ' gives the difference as the flat discount (TextBox6) and stays as typed.
+    <Fact>
+    Public Sub AnAmountDueTypedUnderTheTotalGivesItsDiscount()
+        Dim inv = Invoice("1")
+        Line(inv, "B34S", "2")
+        bas738 = "2"
+        Dim total = Val(Ctl(Of TextBox)(inv, "TextBox41").Text)
+        Dim due = Ctl(Of TextBox)(inv, "TextBox17")
+        Dim typed = CStr(total - 3)
+        due.Text = ""
+        For n = 1 To typed.Length
+            due.Text = typed.Substring(0, n)
+            Application.DoEvents()
+        Next
+        Assert.Equal(3.0, Val(Ctl(Of TextBox)(inv, "TextBox6").Text))
+        Assert.Equal(total - 3, Val(due.Text))
+    End Sub
+
     ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it).
     Private Function Invoice(vat As String) As Form
         bas750 = "0" : bas653 = vat : bas785 = "0"
