@@ -257,6 +257,16 @@ Public Class SalesFaultsTests
         Assert.Equal(total - 3, Val(due.Text))
     End Sub
 
+    ' A VAT invoice's (Form103) line typed after a blank row counts in the total (Label22, without the VAT), as the line
+    ' before it: three pieces at 10.
+    <Fact>
+    Public Sub ALineAfterABlankRowCountsInTheTotal()
+        Dim inv = Invoice("1")
+        Line(inv, "B34S", "1")
+        Line(inv, "B34S", "2", 2)
+        Assert.Equal(Math.Round(30 / 1.15, 2), Math.Round(Val(Ctl(Of Label)(inv, "Label22").Text), 2))
+    End Sub
+
     ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it).
     Private Function Invoice(vat As String) As Form
         bas750 = "0" : bas653 = vat : bas785 = "0"
