@@ -6,7 +6,8 @@ Imports System.Reflection
 ' typed in full in Form103 and the point of sale's default branch under the English interface. The company gets its
 ' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
 ' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
-' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order.
+' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
+' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -265,6 +266,55 @@ Public Class SalesFaultsTests
         Line(inv, "B34S", "1")
         Line(inv, "B34S", "2", 2)
         Assert.Equal(Math.Round(30 / 1.15, 2), Math.Round(Val(Ctl(Of Label)(inv, "Label22").Text), 2))
+    End Sub
+
+    ' Bundles (assembled items of the items directory, Form62) picked with an item in the VAT invoice's (Form103)
+    ' multiple pick (ToolStripMenuItem33, the ticked rows, Button1; bas760 "1" lists a bundle's parts): a one-part
+    ' bundle, a two-part bundle and the item each get their own lines, with no message.
+    <Fact>
+    Public Sub PickedBundlesAndAnItemEachGetTheirOwnLines()
+        Item("B34T", "ممحاة ب34")
+        Item("B34J", "طقم ب34 أ", "B34S")
+        Item("B34K", "طقم ب34 ب", "B34S", "B34T")
+        boxes.Texts.Clear()
+        Dim inv = Invoice("1")
+        bas760 = "1"
+        Tool(inv, "ToolStripMenuItem33").PerformClick()
+        Application.DoEvents()
+        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
+        Dim codes = {"B34J", "B34K", "B34S"}
+        picks.Rows.Add(codes.Length)
+        For i = 0 To codes.Length - 1
+            picks.Rows(i).Cells("Column54").Value = codes(i)
+            picks.Rows(i).Cells(0).Value = True
+        Next
+        Ctl(Of Button)(inv, "Button1").PerformClick()
+        Application.DoEvents()
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
+        Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' An item made in the items directory (Form62) as the constructor makes B34S, unless there; with parts, an assembled
+    ' item (RadioButton2) whose parts (quantity 1, price 10) Form62's own insert_record_drarador009 lists, as its save
+    ' does (in this run the parts page's rows are not saved).
+    Private Sub Item(code As String, name As String, ParamArray parts As String())
+        If Rows("select * from treetable1 where mnumber = @p0", code).Count > 0 Then Return
+        Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202"))
+        Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+        Application.DoEvents()
+        Tool(card, "ToolStripButton6").PerformClick()
+        Ctl(Of TextBox)(card, "TextBox19").Text = code : Ctl(Of TextBox)(card, "TextBox18").Text = name
+        Ctl(Of TextBox)(card, "TextBox6").Text = "10"
+        Ctl(Of CheckBox)(card, "CheckBox7").Checked = True
+        Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+        Ctl(Of RadioButton)(card, If(parts.Length > 0, "RadioButton2", "RadioButton1")).Checked = True
+        Tool(card, "ToolStripButton7").PerformClick()
+        For Each part In parts
+            Dim args = New Object() {"drarador009", name & "  -" & code, name, code, part, Rows("select * from treetable1 where mnumber = @p0", part).Single()("mname"), "1", "", "10", "10"}.Concat(Enumerable.Repeat(CObj(""), 41)).ToArray()
+            card.GetType().GetMethod("insert_record_drarador009").Invoke(card, args)
+        Next
+        card.Close()
     End Sub
 
     ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it).
