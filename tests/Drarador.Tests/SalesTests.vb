@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Sales, stock and point of sale jobs through the program's own screens: the sales invoice (Form263), the
+' Sales, stock and point of sale jobs through the program's own screens: the sales invoice (Form263) and its VAT kind (Form103), the
 ' point of sale (Form37), units (Form194), the items surplus (Form100) and the item card's rename (Form62). The
 ' company gets its own accounts (23xx), item (B23S) and units (b23...) made through the chart of accounts and the
 ' items directory; the invoice options the screens read are set as the options screen (Form72) sets them.
@@ -26,7 +26,7 @@ Public Class SalesTests
             card.Close()
         End If
         For Each a In {"2301|مبيعات ب23|متاجرة|6", "2302|زبون ب23|ميزانية|7", "2303|بضاعة تسليم ب23|متاجرة|6",
-                       "2304|صندوق ب23|ميزانية|8", "2305|خصم ب23|متاجرة|6"}
+                       "2304|صندوق ب23|ميزانية|8", "2305|خصم ب23|متاجرة|6", "2306|ضريبة ب23|ميزانية|8"}
             Dim p = a.Split("|"c)
             If Rows("select * from treetable where anumber = @p0", p(0)).Count = 0 Then
                 Dim tree = Open("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201"))
@@ -60,8 +60,9 @@ Public Class SalesTests
         End If
         ' The base currency (File options), the invoice options' accounts (sales, discount, transport, receivables, cash
         ' box, goods delivery), the point of sale's (discount, cash box, sales) and the sale of a quantity run out (bas417,
-        ' which a new company's upgrade steps set to "0": the item has no stock), as they were again after the test.
-        was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas249, bas183, bas162, bas163, bas652, bas42, bas417}
+        ' which a new company's upgrade steps set to "0": the item has no stock), the invoice's kind and VAT account (bas653,
+        ' bas750, bas785, bas38), as they were again after the test.
+        was = {m_sel, m_sdis_s, m_tran_s, d_payment, selbox, bas249, bas183, bas162, bas163, bas652, bas42, bas417, bas653, bas750, bas785, bas38}
         If bas42 = "" Then bas42 = CStr(Rows("select * from currency").First()("cname"))
         m_sel = Acc("2301") : m_sdis_s = Acc("2305") : m_tran_s = Acc("2305") : d_payment = Acc("2304") : selbox = Acc("2304")
         bas249 = Acc("2303") : bas183 = Acc("2305") : bas162 = Acc("2304") : bas163 = Acc("2301") : bas417 = "1"
@@ -71,6 +72,7 @@ Public Class SalesTests
     Public Sub Dispose() Implements IDisposable.Dispose
         m_sel = was(0) : m_sdis_s = was(1) : m_tran_s = was(2) : d_payment = was(3) : selbox = was(4)
         bas249 = was(5) : bas183 = was(6) : bas162 = was(7) : bas163 = was(8) : bas652 = was(9) : bas42 = was(10) : bas417 = was(11)
+        bas653 = was(12) : bas750 = was(13) : bas785 = was(14) : bas38 = was(15)
         ProgramFixture.CloseOpened(before)
         boxes.Dispose()
     End Sub
@@ -207,9 +209,37 @@ Public Class SalesTests
         Assert.True(boxes.Texts.All(Function(t) t.StartsWith("هل تريد")), String.Join(" // ", boxes.Texts))
     End Sub
 
+    ' The VAT sales invoice (Form103): the several-words search of its items panel (ToolStripMenuItem33, RadioButton8)
+    ' lists the item and adds no blank lines to the invoice's grid.
+    <Fact>
+    Public Sub TheSeveralWordsSearchAddsNoLinesToTheVatInvoice()
+        Dim inv = VatInvoice()
+        Dim lines = Ctl(Of DataGridView)(inv, "DataGridView1").Rows.Count
+        Dim mode = GetSetting("Drarador", "ranom", "flat55", "")
+        Try
+            Tool(inv, "ToolStripMenuItem33").PerformClick()
+            Ctl(Of RadioButton)(inv, "RadioButton8").Checked = True
+            Ctl(Of TextBox)(inv, "TextBox10").Text = "قلم ب23"
+            Application.DoEvents()
+            Assert.True(Ctl(Of DataGridView)(inv, "DataGridView2").Rows.Count > 0, String.Join(" // ", boxes.Texts))
+            Assert.Equal(lines, Ctl(Of DataGridView)(inv, "DataGridView1").Rows.Count)
+        Finally
+            SaveSetting("Drarador", "ranom", "flat55", mode)
+        End Try
+    End Sub
+
     ' The sales invoice opened from its menu (the first store chosen), its messages of opening kept.
     Private Function Invoice() As Form
         Dim inv = Open("Form263", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
+        Return inv
+    End Function
+
+    ' The VAT sales invoice (Form103) opened from its menu, with VAT on (bas653 "1", as Form10 saves it) and its VAT
+    ' account (bas38, as Form72 saves it).
+    Private Function VatInvoice() As Form
+        bas750 = "0" : bas653 = "1" : bas785 = "0" : bas38 = Acc("2306")
+        Dim inv = Open("Form103", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
         Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
         Return inv
     End Function
