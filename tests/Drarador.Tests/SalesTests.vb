@@ -228,6 +228,22 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' A user with neither the right to add nor to edit sales (usella, usellu "0") cannot save from a new VAT invoice
+    ' (Form103, its New button).
+    <Fact>
+    Public Sub ANewVatInvoiceKeepsSaveOffWithoutSalesRights()
+        Dim rights = {usella, usellu}
+        usella = "0" : usellu = "0"
+        Try
+            Dim inv = VatInvoice()
+            Tool(inv, "ToolStripButton1").PerformClick()
+            Application.DoEvents()
+            Assert.False(Tool(inv, "ToolStripButton2").Enabled, String.Join(" // ", boxes.Texts))
+        Finally
+            usella = rights(0) : usellu = rights(1)
+        End Try
+    End Sub
+
     ' The sales invoice opened from its menu (the first store chosen), its messages of opening kept.
     Private Function Invoice() As Form
         Dim inv = Open("Form263", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
