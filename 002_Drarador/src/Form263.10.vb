@@ -285,7 +285,6 @@ Partial Public Class Form263
                                     ' The current row is cached, and the cells below read from it.
                                     ' The pricing test still reads the same row through the table.
                                     data_row11 = data_set11.Tables(0).Rows(i)
-                                    DataGridView1.Rows.Add()
                                     jj4 = jj4 + 1
                                     With DataGridView2
                                         ' This branch addresses cells by column name rather than
