@@ -224,7 +224,6 @@ Partial Public Class Form251
                             DataGridView2.Rows.Add(kk11 + 1)
                             For x = 0 To kk11
                                 data_row11 = data_set11.Tables(0).Rows(x)
-                                DataGridView1.Rows.Add()
                                 i_0 += 1
                                 With DataGridView2
                                     ' Cells are addressed by column name here, so this branch does
