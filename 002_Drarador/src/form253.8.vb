@@ -240,7 +240,6 @@ Partial Public Class form253
                                 DataGridView2.Rows.Add(kk11 + 1)
                                 For i As Integer = "0" To kk11
                                     data_row11 = data_set11.Tables(0).Rows(i)
-                                    DataGridView1.Rows.Add()
                                     ' oo is the running grid row across all words, so it must not
                                     ' be reset inside the word loop. Rows here are filled by
                                     ' column name, not by cell index as in the other two modes.
