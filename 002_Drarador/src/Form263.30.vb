@@ -39,7 +39,9 @@ Partial Public Class Form263
                 ' Rounds d_price through the countn format string before storing it as a Double.
                 DataGridView1.Rows(mn_).Cells("Column7").Value = CDbl(d_price.ToString(countn))
                 wd3 = Brcod(mosh, wd2)
-                DataGridView1.Rows(mn_).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(mn_).Cells("Column1").Value = wd3
+                End If
                 Infooo(mn_)
             End If
         Catch ex As Exception
