@@ -42,7 +42,9 @@ Partial Public Class Form251
                 ' rounded value.
                 DataGridView1.Rows(j1).Cells("Column7").Value = CDbl(d_price.ToString(countn))
                 wd3 = Brcod(h8, wd2)
-                DataGridView1.Rows(j1).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(j1).Cells("Column1").Value = wd3
+                End If
                 Call Infooo(j1)
             End If
         Catch ex As Exception
