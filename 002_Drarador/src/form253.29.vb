@@ -43,7 +43,9 @@ Partial Public Class form253
                 ' formatted value.
                 DataGridView1.Rows(f2).Cells("Column7").Value = CDbl(d_price.ToString(countn))
                 wd3 = Brcod(w1, wd2)
-                DataGridView1.Rows(f2).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(f2).Cells("Column1").Value = wd3
+                End If
                 Call Infooo(f2)
             End If
         Catch ex As Exception
