@@ -51,12 +51,11 @@ Partial Public Class Form263
 
                         l2 = m1.Substring(ind + 1, lstr1 - (ind + 1))
                         ' A two-digit fraction is taken as written, with a leading zero dropped by
-                        ' Val. A single digit below 9 gets a trailing zero, so "5" is read as
-                        ' fifty hundredths, not five. l2 is compared as a number in the ElseIf, so
-                        ' it has to be numeric text there.
+                        ' Val. A single digit gets a trailing zero, so "5" is read as fifty
+                        ' hundredths, not five.
                         If l2.Length = 2 Then
                             l2 = Val(l2)
-                        ElseIf l2 < 9 Then
+                        ElseIf l2.Length = 1 Then
                             l2 = l2 & "0"
                         End If
 
