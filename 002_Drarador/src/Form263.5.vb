@@ -130,7 +130,7 @@ Partial Public Class Form263
                             tkd2 = tkd1.Substring(i44 + 1, bk1 - (i44 + 1))
                             If tkd2.Length = 2 Then
                                 tkd2 = Val(tkd2)
-                            ElseIf tkd2 < 9 Then
+                            ElseIf tkd2.Length = 1 Then
                                 tkd2 = tkd2 & "0"
                             End If
                             N1re = Get_String_A(Val(a1))
