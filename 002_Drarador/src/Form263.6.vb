@@ -102,7 +102,7 @@ Partial Public Class Form263
                             ' before both are turned into words.
                             If storn.Length = 2 Then
                                 storn = Val(storn)
-                            ElseIf storn < 9 Then
+                            ElseIf storn.Length = 1 Then
                                 storn = storn & "0"
                             End If
                             fk1 = Get_String_A(Val(fk12))
