@@ -57,10 +57,9 @@ Partial Public Class form253
                         ' "05" becomes 5, so it is spelled as five.
                         If Rstr1.Length = 2 Then
                             Rstr1 = Val(Rstr1)
-                        ElseIf Rstr1 < 9 Then
-                            ' A single digit below 9 is read as tenths and padded with a zero.
-                            ' Example: "5" becomes "50", so 125.5 is spelled as 125 and fifty. The
-                            ' comparison converts Rstr1 to a number.
+                        ElseIf Rstr1.Length = 1 Then
+                            ' A single digit is read as tenths and padded with a zero.
+                            ' Example: "5" becomes "50", so 125.5 is spelled as 125 and fifty.
                             Rstr1 = Rstr1 + "0"
                         End If
 
