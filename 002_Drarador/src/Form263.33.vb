@@ -237,9 +237,9 @@ MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
             End If
 
-            ' With the Arabic card caption, a non-zero Label92 blocks the save unless msg1_103 is
-            ' 5.
-            If Val(Label92.Text.Trim) <> 0 And ComboBox1.Text = "بطاقة" Then
+            ' With the card caption, Arabic or English, a non-zero Label92 blocks the save unless
+            ' msg1_103 is 5.
+            If Val(Label92.Text.Trim) <> 0 And (ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card") Then
 
                 If msg1_103 = 5 Then
 
@@ -345,12 +345,12 @@ MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         ' and the amok test below still runs.
                         Try
                             If ListBox3.Items.Count >= 0 Then
-                                For i As Integer = 0 To ListBox3.Items.Count
+                                For i As Integer = 0 To ListView3.Items.Count - 1
                                     ListView3.Items(i).Checked = True
                                 Next
                             End If
                             If ListBox2.Items.Count >= 0 Then
-                                For i As Integer = 0 To ListBox2.Items.Count
+                                For i As Integer = 0 To ListView2.Items.Count - 1
                                     ListView2.Items(i).Checked = True
                                 Next
                             End If
@@ -782,9 +782,9 @@ MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             End If
 
 
-            ' This block runs only for the Arabic card caption. The balance check at 725 applies
-            ' only to new invoices with saveeee "1".
-            If ComboBox1.Text = "بطاقة" Then
+            ' This block runs only for the card caption, Arabic or English. The balance check at
+            ' 725 applies only to new invoices with saveeee "1".
+            If ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card" Then
 
                 If add_fa = "0" Then
 
