@@ -150,7 +150,7 @@ Partial Public Class Form251
             ' msg1_103 is 5 and Label25 is exactly the negative of Label92. For example, Label92
             ' -50 and Label25 50 passes: 50 goes into TextBox6 and Label92 becomes 0. Any other
             ' case stops the save.
-            If Val(Label92.Text.Trim) <> 0 And ComboBox1.Text = "بطاقة" Then
+            If Val(Label92.Text.Trim) <> 0 And (ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card") Then
                 If msg1_103 = 5 Then
 
                     If Val(Label25.Text) = Val(Label92.Text.Trim) * -1 Then
@@ -243,7 +243,7 @@ Partial Public Class Form251
                             If ListBox3.Items.Count >= 0 Then
 
 
-                                For pp As Integer = 0 To ListBox3.Items.Count
+                                For pp As Integer = 0 To ListView3.Items.Count - 1
                                     ListView3.Items(pp).Checked = True
 
                                 Next
@@ -252,7 +252,7 @@ Partial Public Class Form251
                             If ListBox2.Items.Count >= 0 Then
 
 
-                                For pp As Integer = 0 To ListBox2.Items.Count
+                                For pp As Integer = 0 To ListView2.Items.Count - 1
                                     ListView2.Items(pp).Checked = True
 
                                 Next
@@ -575,7 +575,7 @@ Partial Public Class Form251
             ' must cover the total (Label92 zero). Each card amount above zero needs its card
             ' type, and a change amount in TextBox29 needs the account in ComboBox18. Every
             ' failure opens TabItem2.
-            If ComboBox1.Text = "بطاقة" Then
+            If ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card" Then
                 If add_fa = "0" Then
                     If saveeee = "1" Then
                         If Val(Label92.Text) <> 0 Then
