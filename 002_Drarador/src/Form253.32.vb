@@ -154,7 +154,7 @@ Partial Public Class form253
             ' A card payment with a non-zero remainder in Label92 is accepted only when msg1_103
             ' is 5 and Label25 equals minus Label92. For example, Label92 = -50 and Label25 = 50
             ' moves 50 into TextBox6 and clears the remainder.
-            If Val(Label92.Text.Trim) <> 0 And ComboBox1.Text = "بطاقة" Then
+            If Val(Label92.Text.Trim) <> 0 And (ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card") Then
                 If msg1_103 = 5 Then
                     If Val(Label25.Text) = Val(Label92.Text.Trim) * -1 Then
                         TextBox6.Text = Val(Label25.Text)
@@ -235,14 +235,14 @@ Partial Public Class form253
                         Next
                         Try
                             If ListBox3.Items.Count >= 0 Then
-                                For c As Integer = "0" To ListBox3.Items.Count
+                                For c As Integer = "0" To ListView3.Items.Count - 1
                                     ListView3.Items.Item(c).Checked = True
                                 Next
                             End If
 
 
                             If ListBox2.Items.Count >= 0 Then
-                                For c2 As Integer = "0" To ListBox2.Items.Count
+                                For c2 As Integer = "0" To ListView2.Items.Count - 1
                                     ListView2.Items.Item(c2).Checked = True
                                 Next
                             End If
@@ -537,7 +537,7 @@ Partial Public Class form253
             ' For a new card invoice with saveeee "1", the payments must add up exactly, leaving
             ' Label92 at 0. In every card case, each card amount above 0 needs its card type, and
             ' a cash remainder in TextBox29 needs its account in ComboBox18.
-            If ComboBox1.Text = "بطاقة" Then
+            If ComboBox1.Text = "بطاقة" Or ComboBox1.Text = "Card" Then
                 If add_fa = "0" Then
                     If saveeee = "1" Then
                         If Val(Label92.Text) <> 0 Then
