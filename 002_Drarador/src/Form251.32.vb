@@ -51,12 +51,13 @@ Partial Public Class Form251
                         If user_name <> data_row19("bname") Then
 
                             If btm = "1" Then
-                                ' Rows are ordered ascending and the last one is taken, so btm "1"
-                                ' lands on the user's highest invoice below dd. btm 2 lands on the
-                                ' user's highest invoice above dd in this branch.
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber < @dd and brank <= @urank order by bnumber"
+                                ' Rows are ordered ascending for btm "1" and descending for btm 2,
+                                ' and the last one is taken, so btm "1" lands on the user's highest
+                                ' invoice below dd and btm 2 on the user's lowest invoice above dd,
+                                ' both in this branch.
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber < @dd and brank <= @urank and bill40=@branch order by bnumber"
                             ElseIf btm = 2 Then
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber > @dd and brank <= @urank and bill40=@branch order by bnumber"
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber > @dd and brank <= @urank and bill40=@branch order by bnumber desc"
                             End If
 
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
