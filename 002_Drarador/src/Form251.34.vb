@@ -39,14 +39,15 @@ Partial Public Class Form251
                     If user_name <> data_row19.Item("bname") Then
 
                         ' btm "1" looks for a lower number and 2 for a higher one. The list is
-                        ' ascending and its last row is taken, so for "1" that is the nearest
-                        ' lower invoice. Both queries also require brank at or below urank.
+                        ' ascending for "1" and descending for 2 and its last row is taken, so
+                        ' that is the nearest invoice. Both queries also require brank at or
+                        ' below urank.
                         If btm = "1" Then
 
                             strSQL20 = "select * from billt1 where bname = @bname and bnumber < '" & dd & "' and brank <= @brank order by bnumber"
                         ElseIf btm = 2 Then
 
-                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > '" & dd & "' and brank <= @brank order by bnumber"
+                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > '" & dd & "' and brank <= @brank order by bnumber desc"
                         End If
                         data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
                         data_adapter20.SelectCommand.Parameters.AddWithValue("@bname", user_name & "")
