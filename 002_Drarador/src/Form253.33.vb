@@ -52,14 +52,14 @@ Partial Public Class form253
                         data_row19 = data_set19.Tables(0).Rows(kk19)
                         If Module1.user_name <> data_row19.Item("bname") Then
                             If btm = "1" Then
-                                ' btm picks the search direction: "1" looks below the requested
-                                ' number across all branches, and 2 looks above it within the
-                                ' selected branch. For any other btm, strSQL20 keeps whatever text
-                                ' it last held.
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
+                                ' btm picks the search direction within the selected branch: "1"
+                                ' looks below the requested number and 2 above it, nearest first
+                                ' as the last row is taken. For any other btm, strSQL20 keeps
+                                ' whatever text it last held.
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @bname and bnumber < @bnumber and brank <= @brank and bill40=@bill40 order by bnumber"
 
                             ElseIf btm = 2 Then
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @bname and bnumber > @bnumber and brank <= @brank and bill40=@bill40 order by bnumber"
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @bname and bnumber > @bnumber and brank <= @brank and bill40=@bill40 order by bnumber desc"
 
                             End If
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, Module1.CSUD)
