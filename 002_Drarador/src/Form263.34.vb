@@ -56,12 +56,12 @@ Partial Public Class Form263
                                 ' so this picks the user's highest number below the requested one.
                                 ' Example: asking for 105 when the user owns 98, 101 and 104 opens
                                 ' 104.
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber < '" & dd & "' and brank <= @rank order by bnumber"
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber < '" & dd & "' and brank <= @rank and bill40=@branch order by bnumber"
                             ElseIf btm = 2 Then
-                                ' This list is also ascending with the last row taken, so it picks
-                                ' the user's highest number above the requested one, within the
+                                ' This list is descending with the last row taken, so it picks
+                                ' the user's lowest number above the requested one, within the
                                 ' current branch.
-                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber > '" & dd & "' and brank <= @rank and bill40=@branch order by bnumber"
+                                strSQL20 = "select * from bill2 where bill31='' and bname = @user and bnumber > '" & dd & "' and brank <= @rank and bill40=@branch order by bnumber desc"
                             End If
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
                             data_adapter20.SelectCommand.Parameters.AddWithValue("@user", user_name & "")
