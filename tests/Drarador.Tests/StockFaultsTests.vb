@@ -88,6 +88,27 @@ Public Class StockFaultsTests
         Assert.Equal({"4", "i6"}, {CStr(Val(CStr(row("a_in")))), CStr(row("mat11"))})
     End Sub
 
+    ' Purchase requests (Form106, ButtonItem126) of an item by name, from tomorrow with the earlier balance
+    ' (CheckBox2), its store picked after the name: the earlier-balance row shows the 4 bought today (the store
+    ' pick was wiped, and the balance overwritten with 0 by the running totals).
+    <Fact>
+    Public Sub TheItemReportKeepsItsEarlierBalance()
+        Dim f = Company()
+        Dim item = Bought(f, "I42B1", "مبراة ب42", 4, Nothing)
+        Dim store = CStr(Rows("select * from stores1 order by serial").First()("sname"))
+        Dim balance As Object = Nothing
+        WithScreens(Sub(boxes)
+                        Dim r = CType(Opened("Form106", Sub() ProgramFixture.ClickMenu(f, "ButtonItem126")), Form106)
+                        r.DateTimePicker1.Value = Today.AddDays(1) : r.DateTimePicker2.Value = Today.AddDays(2)
+                        r.TextBox3.Text = item
+                        r.CheckBox2.Checked = True
+                        r.ComboBox5.SelectedItem = store
+                        r.ToolStripButton1.PerformClick()
+                        balance = r.DataGridView1.Item(9, 0).Value
+                    End Sub)
+        Assert.Equal(4.0, Val(CStr(balance)))
+    End Sub
+
     ' Invoices > material transfer (Form66): the transfer's out and in rows keep their quantities when
     ' Stores > item movement (Form35) recalculates the item (update_mat).
     <Fact>
