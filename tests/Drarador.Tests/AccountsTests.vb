@@ -188,6 +188,31 @@ Public Class AccountsTests
                     End Sub)
     End Sub
 
+    ' Voucher options (Form109): the list's selection moved to another user without a click (as the arrow keys move
+    ' it), then saved: the note shown is saved for the user it was read from and the other user's stays (it was
+    ' written over the other user's).
+    <Fact>
+    Public Sub TheVoucherOptionsAreSavedForTheUserShown()
+        Dim f = program.MainForm()
+        Dim shown As String = Nothing
+        WithScreens(Sub(boxes)
+                        If Rows("select * from user_gaid where uname = 'VoOther'").Count = 0 Then
+                            Dim u = CType(Opened("Form212", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1303")), Form212)
+                            u.ToolStripButton1.PerformClick()
+                            u.TextBox1.Text = "VoOther" : u.TextBox2.Text = "4321" : u.TextBox3.Text = "4321"
+                            u.ToolStripButton2.PerformClick()
+                            u.Close()
+                        End If
+                        Dim o = CType(Opened("Form109", Sub() ProgramFixture.ClickMenu(f, "ButtonItem76")), Form109)
+                        shown = CStr(o.ListBox1.SelectedItem)
+                        o.TextBox8.Text = "VoNote"
+                        o.ListBox1.SelectedItem = If(shown = "VoOther", ProgramFixture.User, "VoOther")
+                        o.ToolStripButton2.PerformClick()
+                    End Sub)
+        Assert.Equal("VoNote", CStr(Rows("select * from basics where uname = '" & shown & "'").Single()("bal_note")))
+        Assert.Empty(Rows("select * from basics where uname <> '" & shown & "' and bal_note = 'VoNote'"))
+    End Sub
+
     Private Shared Function Rows(sql As String) As List(Of DataRow)
         Dim ds As New DataSet
         Call New SqlDataAdapter(sql, CSUD).Fill(ds)
