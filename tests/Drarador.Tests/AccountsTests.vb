@@ -64,6 +64,33 @@ Public Class AccountsTests
         Assert.Equal(before.Concat({"AcInRowOne  -9613", "AcInRowTwo  -9614"}).OrderBy(Function(x) x), after.OrderBy(Function(x) x))
     End Sub
 
+    ' Chart of accounts (Form113): a rename reaches a voucher row (drarador006) that names the account only in taa12
+    ' and a bill9 row that names it only in bill903 (each rename stopped when no row named it in the first column).
+    <Fact>
+    Public Sub ARenameReachesRowsThatNameTheAccountInALaterColumn()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        a.ToolStripButton1.PerformClick()
+                        a.TextBox1.Text = "9281" : a.TextBox2.Text = "RnBefore"
+                        a.ToolStripButton2.PerformClick()
+                        AddRow("drarador006", "taa01=RnVoucher", "taa02=RnOther", "taa12=RnBefore  -9281")
+                        AddRow("bill9", "bill901=RnVoucher", "bill902=RnOther", "bill903=RnBefore  -9281")
+                        a.TextBox21.Text = "RnBefore"
+                        Raise(a.TextBox21, "OnLeave", EventArgs.Empty)
+                        a.ListBox12.SelectedIndex = 0
+                        Raise(a.ListBox12, "OnDoubleClick", EventArgs.Empty)
+                        a.TextBox2.Text = "RnAfter"
+                        a.ToolStripButton2.PerformClick()
+                    End Sub)
+        Dim taa12 = CStr(Rows("select * from drarador006 where taa01 = 'RnVoucher'").Single()("taa12"))
+        Dim bill903 = CStr(Rows("select * from bill9 where bill901 = 'RnVoucher'").Single()("bill903"))
+        Exec("delete from drarador006 where taa01 = @n", "@n", "RnVoucher")
+        Exec("delete from bill9 where bill901 = @n", "@n", "RnVoucher")
+        Assert.Equal("RnAfter  -9281", taa12)
+        Assert.Equal("RnAfter  -9281", bill903)
+    End Sub
+
     ' Report texts (Form69, opened by a double-click on Form1's logo): the first save of a report's texts for a user
     ' lands in the row the report's first selection inserted.
     <Fact>
@@ -222,6 +249,21 @@ Public Class AccountsTests
     Private Shared Sub Exec(sql As String, name As String, value As String)
         Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
             cmd.Parameters.AddWithValue(name, value)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' One row of the table with the given "column=value"s, the other columns empty.
+    Private Shared Sub AddRow(table As String, ParamArray values() As String)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter("select * from " & table & " where 1 = 0", CSUD).Fill(ds)
+        Dim cols = ds.Tables(0).Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName <> "serial").Select(Function(c) c.ColumnName).ToList()
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("insert into " & table & " (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "@" & c)) & ")", cn)
+            For Each c In cols
+                Dim v = values.FirstOrDefault(Function(x) x.StartsWith(c & "="))
+                cmd.Parameters.AddWithValue("@" & c, If(v Is Nothing, "", v.Substring(c.Length + 1)))
+            Next
             cn.Open()
             cmd.ExecuteNonQuery()
         End Using
