@@ -91,6 +91,23 @@ Public Class AccountsTests
         Assert.Equal("RnAfter  -9281", bill903)
     End Sub
 
+    ' Chart of accounts (Form113): after a save the next number is proposed with the carry past a 9 (929 gave the
+    ' number proposed before it, and 12345699 gave "1234569:").
+    <Fact>
+    Public Sub TheNextAccountNumberCarriesPastANine()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        For Each acc In {"929:NxThreeDigits:930", "12345699:NxEightDigits:12345700"}
+                            Dim p = acc.Split(":"c)
+                            a.ToolStripButton1.PerformClick()
+                            a.TextBox1.Text = p(0) : a.TextBox2.Text = p(1)
+                            a.ToolStripButton2.PerformClick()
+                            Assert.Equal(p(2), a.TextBox1.Text)
+                        Next
+                    End Sub)
+    End Sub
+
     ' Report texts (Form69, opened by a double-click on Form1's logo): the first save of a report's texts for a user
     ' lands in the row the report's first selection inserted.
     <Fact>
