@@ -210,8 +210,8 @@ oki:
     End Sub
 
     ''' <summary>
-    ''' NFI is rewritten at every visited node. The walk stops early only when a recursive call
-    ''' returns with it set to 1, and that jump skips the remaining siblings.
+    ''' NFI is rewritten at every visited node. A match returns at once, before its children are
+    ''' searched, and a recursive call that returns with NFI set to 1 skips the remaining siblings.
     ''' </summary>
     Public Function FinderSel(ByVal n As TreeNode)
         If ListBox12.SelectedItem = n.Text Then
@@ -220,6 +220,7 @@ oki:
 
             TreeView1.SelectedNode.Expand()
             NFI = 1
+            Exit Function
         Else
             NFI = 0
         End If
