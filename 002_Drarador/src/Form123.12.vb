@@ -35,6 +35,7 @@ Partial Public Class Form123
             TreeView1.SelectedNode = n
             TreeView1.SelectedNode.Expand()
             NFI = 1
+            Exit Function
         Else
             NFI = 0
         End If
