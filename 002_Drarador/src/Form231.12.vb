@@ -150,6 +150,7 @@ Partial Public Class Form231
             TreeView1.SelectedNode = n
             TreeView1.SelectedNode.Expand()
             NFI = 1
+            Exit Function
         Else
             NFI = 0
         End If
