@@ -67,6 +67,9 @@ Partial Public Class Form14
             data_adapter13.Fill(data_set13)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            ' Label60_Click then stops as on a used number, and no account is added unchecked.
+            nu = 1
+            Exit Sub
         End Try
         For j = 0 To data_set13.Tables("treetable").Rows.Count - 1
             data_row = data_set13.Tables("treetable").Rows(j)
