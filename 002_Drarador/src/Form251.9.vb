@@ -94,9 +94,9 @@ Partial Public Class Form251
                                         mow_data1_row1 = mow_data1_row + pp
                                         ' Adds kk3 rows, so kk3 + 1 parts have kk3 + 1 rows. For
                                         ' example, 3 parts give kk3 = 2 and two extra rows.
-                                        ' Rows.Add rejects a count below one, so this needs kk3 of
-                                        ' at least 1.
-                                        DataGridView1.Rows.Add(kk3)
+                                        ' Rows.Add rejects a count below one, so a one-part bundle
+                                        ' adds none.
+                                        If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                     Else
                                         mow_data1_row1 = mow_data1_row1 + 1
                                     End If
