@@ -184,7 +184,7 @@ Partial Public Class Form263
                         t3 = data_row11("unite2") : t4 = data_row11("unite3") : t9 = data_row11("sub1") : t7 = data_row11("sub2")
 
                         If Lode_inv = "L" Then
-                            strSQL3 = "select top 1 * from " & t2 & " where bdate <='" & t5 & "' or bdate <='" & t5 & "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
+                            strSQL3 = "select top 1 * from " & t2 & " where bdate <'" & t5 & "' or bdate ='" & t5 & "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
                         Else
                             ' Top 1 in descending date and order returns the latest movement on or
                             ' before the chosen date. With none, the cost is 0.
