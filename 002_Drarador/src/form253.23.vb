@@ -469,7 +469,7 @@ Partial Public Class form253
                         s2 = data_row11("sub2")
 
                         If Lode_inv = "L" Then
-                            strSQL3 = "select top 1 * from " & t3 & " where bdate <='" + t1 + "' or bdate <='" + t1 + "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
+                            strSQL3 = "select top 1 * from " & t3 & " where bdate <'" + t1 + "' or bdate ='" + t1 + "' and orderz <='" & old_orderz & "' order by bdate DESC,orderz DESC"
                         Else
                             strSQL3 = "select top 1 * from " & t3 & " where bdate <='" + t1 + "' order by bdate DESC,orderz DESC"
                         End If
