@@ -173,7 +173,7 @@ Partial Public Class Form251
     End Sub
 
     Private Sub TextBox44_Leave(sender As Object, e As EventArgs) Handles TextBox44.Leave
-        If ListView7.View = CType(-1, View) Then
+        If ListView7.Visible = True Then
             ListView7.Select()
             ListView7.Focus()
         End If
