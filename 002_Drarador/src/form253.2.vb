@@ -174,7 +174,7 @@ Partial Public Class form253
     End Sub
 
     Private Sub TextBox44_Leave(sender As Object, e As EventArgs) Handles TextBox44.Leave
-        If ListView7.View = -1 Then
+        If ListView7.Visible = True Then
             ListView7.Select()
             ListView7.Focus()
         End If
