@@ -142,7 +142,7 @@ Partial Public Class Form263
     End Function
 
     Private Sub TextBox44_Leave(sender As Object, e As EventArgs) Handles TextBox44.Leave
-        If ListView7.View = True Then
+        If ListView7.Visible = True Then
             ListView7.Select()
             ListView7.Focus()
         End If
