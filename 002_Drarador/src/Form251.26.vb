@@ -126,7 +126,7 @@ Partial Public Class Form251
     ''' has its own Try, so one failure does not stop the others.
     ''' </summary>
     Sub lode_hd1hd2(ByVal t1 As String)
-
+        Dim ser_read As Boolean = False
         Try
             '=================
             strSQL4 = "select * from hamzaph where txt = @txt "
@@ -141,10 +141,11 @@ Partial Public Class Form251
             If kk4 = "0" Then
                 ' A NULL or unreadable photo throws here or in FromStream. The Catch then deletes
                 ' the hamzaph row whose serial is in Erorr_ser, so the logo has to be saved again.
-                ' Erorr_ser keeps its earlier value until the serial below is read.
+                ' A NULL photo throws before the serial is read, so ser_read stops that delete.
                 Dim img() As Byte = data_set4.Tables(0).Rows(kk4).Item("photo")
 
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
 
                 Dim str As New System.IO.MemoryStream(img)
                 PictureBox1.Image = System.Drawing.Image.FromStream(str)
@@ -153,8 +154,9 @@ Partial Public Class Form251
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة مبيعات الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", vbCritical, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         '=============================================
         Try
             ' This uses a fixed txt value for the point-of-sale logo, so unlike the block above it
@@ -169,6 +171,7 @@ Partial Public Class Form251
                 Dim img() As Byte = data_set4.Tables(0).Rows(kk4).Item("photo")
 
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
 
                 Dim str As New System.IO.MemoryStream(img)
                 PictureBox6.Image = System.Drawing.Image.FromStream(str)
@@ -177,8 +180,9 @@ Partial Public Class Form251
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة نقطة بيع الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", vbCritical, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         '================================================
         Try
             ' A second logo is read only when bas733 is "2"; it comes from hamzaph1 into
@@ -195,6 +199,7 @@ Partial Public Class Form251
                     Dim img() As Byte = data_set4.Tables(0).Rows(kk4).Item("photo")
 
                     Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                    ser_read = True
 
                     Dim str As New System.IO.MemoryStream(img)
                     PictureBox3.Image = System.Drawing.Image.FromStream(str)
@@ -204,7 +209,7 @@ Partial Public Class Form251
             End If
         Catch ex As Exception
             MsgBox("الرجاء التحقق من شعار الفاتودة في لوحة التحكم معالج التقارير", vbCritical, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
 
 
