@@ -648,7 +648,7 @@ table_name + " set " + t1 + " = '" + t2 + "'," + t3 + " = '" + t4 + "'," + t5 + 
             If kk20 < 0 Then
                 'ไม่มีในฐานข้อมูล ให้นำเข้า
                 'หาค่า mklfa1 มากสุด +1
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa1"
                 data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
