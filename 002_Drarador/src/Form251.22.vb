@@ -235,7 +235,7 @@ Partial Public Class Form251
                     If Lode_inv = "L" Then
                         ' Top 1 with descending bdate and orderz picks the most recent purchase
                         ' row.
-                        strSQL3 = "select top 1 * from " & t1 & " where bdate <=@bdate or bdate <=@bdate and orderz <=@orderz order by bdate DESC,orderz DESC"
+                        strSQL3 = "select top 1 * from " & t1 & " where bdate <@bdate or bdate =@bdate and orderz <=@orderz order by bdate DESC,orderz DESC"
                     Else
                         strSQL3 = "select top 1 * from " & t1 & " where bdate <=@bdate order by bdate DESC,orderz DESC"
                     End If
