@@ -393,6 +393,9 @@ Partial Public Class Form12
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A4962")
+            ' Label89_Click then stops as on a used number, and no account is added unchecked.
+            nu = 1
+            Exit Sub
         End Try
         Dim num1 As Integer = ds.Tables("treetable").Rows.Count - 1
         For i = 0 To num1
