@@ -72,6 +72,9 @@ Partial Public Class Form6
             da6.Fill(ds6)
         Catch ex As Exception
             Call MessageBox.Show(ex.Message)
+            ' Label60_Click then stops as on a used number, and no account is added unchecked.
+            nu = 1
+            Exit Sub
         End Try
         Dim o As Integer
         ' The whole treetable is scanned. Each match raises its flag (nu for the number, na for
