@@ -209,7 +209,7 @@ Partial Public Class Form251
             End If
         Catch ex As Exception
             MsgBox("الرجاء التحقق من شعار الفاتودة في لوحة التحكم معالج التقارير", vbCritical, "تنبيه")
-            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph1", "serial", Erorr_ser)
         End Try
 
 
