@@ -243,9 +243,8 @@ Partial Public Class Form263
             kk20 = data_set20.Tables(0).Rows.Count - 1
             ' Negative means no active row has this name, so a new one is added.
             If kk20 < 0 Then
-                ' Sorting by mklfa4 puts the highest code in the last row. This holds because
-                ' mklfa4 is stored zero-padded, where "009" sorts before "010".
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                ' Sorting by mklfa1 puts the highest code in the last row.
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa1"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
 
