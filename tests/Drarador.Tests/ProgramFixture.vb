@@ -99,11 +99,14 @@ Public Class ProgramFixture
 
     ''' <summary>Opens the login box on the company's row of the list, types user and password and clicks Button17.</summary>
     Public Shared Sub LogIn(f As Form1, user As String, password As String)
-        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Column1").Value) = Company)
-        f.DataGridView1.CurrentCell = row.Cells("Column1")
-        Dim bounds = f.DataGridView1.GetCellDisplayRectangle(0, row.Index, False)
-        f.DataGridView1.GetType().GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataGridView1, {New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + 5, 0)})
-        Application.DoEvents()
+        ' After a refused log-in the box stays open and the user types again; a click on the row would close it.
+        If Not f.GroupBox1.Visible Then
+            Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Column1").Value) = Company)
+            f.DataGridView1.CurrentCell = row.Cells("Column1")
+            Dim bounds = f.DataGridView1.GetCellDisplayRectangle(0, row.Index, False)
+            f.DataGridView1.GetType().GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataGridView1, {New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + 5, 0)})
+            Application.DoEvents()
+        End If
         f.ComboBox10.Text = user
         f.TextBox2.Text = password
         f.Button17.PerformClick()
