@@ -153,7 +153,7 @@ Partial Public Class Form132
                     delet_data3(data_name)
                     delet_record_D("data_base", data_name)
                     Exit For
-                Else
+                ElseIf i = kk20 Then
                     MsgBox("انت لاتملك صلاحية حذف الملف", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     Exit Sub
                 End If
