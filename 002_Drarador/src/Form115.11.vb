@@ -77,7 +77,7 @@ Partial Public Class Form115
                             If btm = 1 Then
                                 strSQL20 = "select * from bill where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                             ElseIf btm = 2 Then
-                                strSQL20 = "select * from bill where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                                strSQL20 = "select * from bill where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
                             End If
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
                             data_adapter20.SelectCommand.Parameters.AddWithValue("@bname", If(user_name, ""))
@@ -95,10 +95,9 @@ Partial Public Class Form115
 
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", vbInformation + vbMsgBoxRight, "تنبيه")
-                                ' This puts back the number of the bill already shown and stops
-                                ' before anything is loaded.
+                                ' This puts back the number of the bill already shown, which is
+                                ' then loaded again below.
                                 ToolStripTextBox1.Text = now_number_bill115
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -132,7 +131,6 @@ Partial Public Class Form115
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", vbInformation + vbMsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill115
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -371,7 +369,18 @@ Partial Public Class Form115
                     End If
                     ' After the loop, data_row15 is again row kk15, the same row the header was
                     ' read from.
-                    Call lode_kid(Val(data_row15("bnumber")), data_row15("bill16"))
+                    If kk15 >= 0 Then
+                        Call lode_kid(Val(data_row15("bnumber")), data_row15("bill16"))
+                    Else
+                        DataGridView3.Rows.Clear()
+                        DataGridView3.Rows.Add(25)
+                        Label38.Text = 0
+                        Label41.Text = 0
+                        Label42.Text = 0
+                        Label43.Text = 0
+                        Call Coloring_rows_DataGridView3(DataGridView3)
+                        Call AutoNumberDataGridRows(DataGridView3)
+                    End If
                     Call Lap_datagridveiw1()
 
                     mjmek = 0
