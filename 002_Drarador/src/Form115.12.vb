@@ -45,8 +45,8 @@ Partial Public Class Form115
     End Sub
 
     ''' <summary>
-    ''' Inserts 16 values. The Decimal and Integer arguments go through CStr, which formats with the
-    ''' current culture, e.g. 12.5 becomes "12,5" under a comma-decimal culture. The server then
+    ''' Inserts 16 values. The Decimal arguments are formatted with the invariant culture, e.g. 12.5
+    ''' stays "12.5" under any culture; the Integer arguments go through CStr. The server then
     ''' converts that text to the column type.
     ''' </summary>
     Public Sub Insert_record2(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As Decimal, ByVal t9 As Decimal, ByVal t10 As Decimal, ByVal t11 As Decimal, ByVal t12 As Decimal, ByVal t13 As Decimal, ByVal t14 As Integer, ByVal t15 As String, ByVal t16 As Integer)
@@ -56,9 +56,9 @@ Partial Public Class Form115
         Dim MSQL As SqlClient.SqlCommand = New_insert_command(table_name, New String() {
                                                                   t1, t2, t3,
                                                                   t4, t5, t6,
-                                                                  t7, CStr(t8), CStr(t9),
-                                                                  CStr(t10), CStr(t11), CStr(t12),
-                                                                  CStr(t13), CStr(t14), t15,
+                                                                  t7, t8.ToString(System.Globalization.CultureInfo.InvariantCulture), t9.ToString(System.Globalization.CultureInfo.InvariantCulture),
+                                                                  t10.ToString(System.Globalization.CultureInfo.InvariantCulture), t11.ToString(System.Globalization.CultureInfo.InvariantCulture), t12.ToString(System.Globalization.CultureInfo.InvariantCulture),
+                                                                  t13.ToString(System.Globalization.CultureInfo.InvariantCulture), CStr(t14), t15,
                                                                   CStr(t16)}, oCmd.Connection)
         Try
             oCmd.Connection.Open()
