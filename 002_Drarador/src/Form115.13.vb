@@ -301,7 +301,7 @@ Partial Public Class Form115
                         If total4 > 0 Then
                             cash = ((m_cast * qot) + (total4 * average)) / (total4 + m_cast)
                         Else
-                            cash = DataGridView1.Rows(i).Cells("Column8").Value / m_sub1
+                            cash = DataGridView1.Rows(i).Cells("Column7").Value / m_sub1
                         End If
                         prof = 0
                         count_m = 0
@@ -503,7 +503,7 @@ Partial Public Class Form115
             ' a zero amount.
             If TextBox8.Text.Trim <> "0" Then
                 Insert_record1(m_count3, m_sms, "0", ComboBox9.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, now_number_bill115, sms, TextBox7.Text.Trim, 0, old_orderz, 0, "", 0, d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
-                Insert_record1(box3, "0", m_sms, ComboBox10.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, now_number_bill115, sms, 0, TextBox7.Text.Trim, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
+                Insert_record1(box3, "0", m_sms, ComboBox10.Text, "مصاريف نقل فاتورة مشتريات " & decl, datese, now_number_bill115, sms, TextBox7.Text.Trim, 0, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                 Insert_record9("daily", m_sms, "0", ComboBox9.Text, decl, datese, sms & " " & now_number_bill115, sms, ToolStripLabel3.Text, DomainUpDown1.Text, 0, old_orderz, 0, 0, 0, d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, now_number_bill115, "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                 Insert_record9("daily", "0", m_sms, ComboBox10.Text, decl, datese, sms & " " & now_number_bill115, sms, ToolStripLabel3.Text, DomainUpDown1.Text, 0, old_orderz, 0, 0, 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, now_number_bill115, "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
             End If
