@@ -305,7 +305,7 @@ Partial Public Class Form115
                         q1 = Val(DataGridView1.Rows(r).Cells("Column9").Value) * Val(DataGridView1.Rows(r).Cells("Column21").Value) / 100
                         q1 = CDbl(q1.ToString(countn))
                         DataGridView1.Rows(r).Cells("Column22").Value = DataGridView1.Rows(r).Cells("Column9").Value + q1
-                        DataGridView1.Rows(r).Cells("Column23").Value = DataGridView1.Rows(r).Cells("Column10").Value * DataGridView1.Rows(r).Cells("Column3").Value
+                        DataGridView1.Rows(r).Cells("Column23").Value = DataGridView1.Rows(r).Cells("Column22").Value * DataGridView1.Rows(r).Cells("Column3").Value
                     Else
                         q1 = 0
                         DataGridView1.Rows(r).Cells("Column22").Value = DataGridView1.Rows(r).Cells("Column9").Value + q1
