@@ -386,8 +386,8 @@ Partial Public Class Form115
             End If
 
         Catch ex As Exception
-            ' Any failure only shows a message. The output fields keep whatever values they held
-            ' at that point.
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1151")
             Exit Sub
         End Try
