@@ -130,9 +130,9 @@ Partial Public Class Form115
                 If m5 = m3 Then
                     mmed = mmed * 1
                 ElseIf m5 = m4 Then
-                    mmed = mmed * uni1
+                    mmed = mmed * 1
                 ElseIf m5 = dd Then
-                    mmed = mmed * uni2
+                    mmed = mmed * 1
 
                 End If
 
