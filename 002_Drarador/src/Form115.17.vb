@@ -96,7 +96,7 @@ Partial Public Class Form115
 
                     ' Unit 2 keeps its six tiers in trem12 to trem17, and unit 3 keeps them in
                     ' trem18 to trem23. They are fixed prices or markup percents, as with pro1 to
-                    ' pro6. Each markup is applied to the same last mmed cost.
+                    ' pro6. Each markup is applied to the last mmed cost scaled by sub1 or sub2.
                     If data_row12("pricing") = 0 Then
                         p1 = data_row12("trem12")
                         p2 = data_row12("trem13")
@@ -122,6 +122,7 @@ Partial Public Class Form115
                         End If
 
                         '------------------------------------------------------------------------------------------------------------------------
+                        t2 = t2 * CDec(data_row12("sub1"))
                         p1 = t2 + ((t2 * data_row12("trem12")) / 100)
                         p2 = t2 + ((t2 * data_row12("trem13")) / 100)
                         p3 = t2 + ((t2 * data_row12("trem14")) / 100)
@@ -175,6 +176,7 @@ Partial Public Class Form115
                             t2 = 0
                         End If
                         '------------------------------------------------------------------------------------------------------------------------
+                        t2 = t2 * CDec(data_row12("sub2"))
                         p1 = t2 + ((t2 * data_row12("trem18")) / 100)
                         p2 = t2 + ((t2 * data_row12("trem19")) / 100)
                         p3 = t2 + ((t2 * data_row12("trem20")) / 100)
