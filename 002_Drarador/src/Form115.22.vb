@@ -85,9 +85,9 @@ Partial Public Class Form115
                 sPath = sPath & "\"
                 Dim sFile As String = Path.GetFileName(SaveFileDialog1.FileName)
                 If Not (Me.PictureBox5.Image Is Nothing) Then
-                    ' Save(String) takes the format from the image itself, not from the .jpg name.
+                    ' The image is written in JPEG format to match the .jpg name.
                     ' With no image, nothing is written and no message appears.
-                    Me.PictureBox5.Image.Save(Path.Combine(sPath, sFile))
+                    Me.PictureBox5.Image.Save(Path.Combine(sPath, sFile), System.Drawing.Imaging.ImageFormat.Jpeg)
                 End If
             End If
         Catch ex As Exception
