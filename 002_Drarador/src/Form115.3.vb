@@ -68,6 +68,8 @@ Partial Public Class Form115
             ' The image is always stored as PNG, whatever the source file format was.
             If PictureBox5.Image IsNot Nothing Then
                 PictureBox5.Image.Save(ims, System.Drawing.Imaging.ImageFormat.Png)
+            Else
+                Exit Sub
             End If
 
             data = ims.GetBuffer
@@ -133,7 +135,7 @@ Partial Public Class Form115
             data_adapter20.Fill(data_set20)
 
             kk20 = data_set20.Tables(0).Rows.Count - 1
-            ' A photo that fails to decode is skipped without a message.
+            ' A photo that fails to decode gets a blank placeholder, without a message.
             For xx = 0 To kk20
                 Try
                     data_row20 = data_set20.Tables(0).Rows(xx)
@@ -144,6 +146,7 @@ Partial Public Class Form115
                     ' Every image gets the same key, so images are reached by index only.
                     ImageList1.Images.Add("myPhoto", Img)
                 Catch ex As Exception
+                    ImageList1.Images.Add("myPhoto", New Bitmap(ImageList1.ImageSize.Width, ImageList1.ImageSize.Height))
                 End Try
             Next
             For xx = 0 To kk20
@@ -210,9 +213,9 @@ Partial Public Class Form115
                 PictureBox2.Image = Image.FromFile(OpenFileDialog1.FileName)
                 Dim ww As Integer
                 Dim hh As Integer
-                ' These are the PictureBox2 control dimensions, not those of the loaded image.
-                ww = PictureBox2.Width
-                hh = PictureBox2.Height
+                ' These are the dimensions of the loaded image, not of the PictureBox2 control.
+                ww = PictureBox2.Image.Width
+                hh = PictureBox2.Image.Height
                 Label62.Text = ww & "X" & hh
                 Dim ff1 As Integer
                 Dim bb1 As Integer
