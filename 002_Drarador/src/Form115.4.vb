@@ -852,7 +852,7 @@ Partial Public Class Form115
                                                 ' rather than mnumber, and unite2 is selected.
                                                 DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem10")
                                                 DataGridView1.Rows(uu).Cells("Column2").Value = data_row1("mname")
-                                                DataGridView1.Rows(uu).Cells("Column125").Value = data_row1("trem1")
+                                                DataGridView1.Rows(uu).Cells("Column15").Value = data_row1("trem1")
 
                                                 If Custom10 = "حربه" Then
                                                     If DataGridView1.Rows(uu).Cells("Column12").Value = "" Then
@@ -1233,7 +1233,7 @@ Partial Public Class Form115
                                         DataGridView1.Rows(uu).Cells("Column21").Value = Pvat
                                     End If
 
-                                    DataGridView1.Rows(uu).Cells("Column23").Value = vat_k
+                                    DataGridView1.Rows(uu).Cells("Column24").Value = vat_k
                                 ElseIf ck <> 0 Then
                                     mow_data1_row = ron
                                     DataGridView1.Enabled = False
