@@ -292,8 +292,11 @@ Partial Public Class Form115
                         End If
 
                     Next
-                    If va11 = -1 Then va11 = 0
-                    Label31.Text = va11 + 1
+                    If va11 = -1 Then
+                        Label31.Text = 0
+                    Else
+                        Label31.Text = va11 + 1
+                    End If
 
                 End If
 
