@@ -185,7 +185,7 @@ If RadioButton6.Checked = True Then
                 End If
             Next i1
             If DataGridView1.Rows.Count < eqv Then
-                DataGridView1.Rows.Add(eqv - 300)
+                DataGridView1.Rows.Add(eqv - DataGridView1.Rows.Count)
                 Coloring_rows_DataGridView(DataGridView1)
                 AutoNumberDataGridRows(DataGridView1)
             End If
@@ -258,7 +258,7 @@ If RadioButton6.Checked = True Then
                                     DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = 1
                                 End If
 
-                                em.Dispose()
+                                em.Items.Clear()
                                 em.Items.Add(data_row11("unite1"))
                                 em.Items.Add(data_row11("unite2"))
                                 em.Items.Add(data_row11("unite3"))
@@ -348,7 +348,7 @@ If RadioButton6.Checked = True Then
                                     DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = 1
                                 End If
 
-                                em.Dispose()
+                                em.Items.Clear()
                                 em.Items.Add(data_row11("unite1"))
                                 em.Items.Add(data_row11("unite2"))
                                 em.Items.Add(data_row11("unite3"))
