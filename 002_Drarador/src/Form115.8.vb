@@ -3,6 +3,7 @@ Imports System.IO.Ports
 Imports System.Drawing.Printing
 Partial Public Class Form115
     Inherits System.Windows.Forms.Form
+    Private esc_list As Boolean = False
 
 
 
@@ -468,9 +469,9 @@ Partial Public Class Form115
                     ComboBox1.Text = "آجل"
                     ComboBox1.Enabled = False
                 End If
+                TextBox4.Text = data_row22.Item("trea24")
             End If
 
-            TextBox4.Text = data_row22.Item("trea24")
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
             ListBox2.Visible = False
@@ -492,14 +493,19 @@ Partial Public Class Form115
             ListBox2_DoubleClick(sender, e)
         End If
         If e.KeyChar = Chr(27) Then
+            esc_list = True
             ListBox2.Visible = False
             TextBox2.Focus()
             TextBox2.SelectAll()
+            esc_list = False
         End If
     End Sub
 
     Private Sub ListBox2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.Leave
         Try
+            If esc_list Then
+                Exit Sub
+            End If
             ' With a single item it is taken even if nothing is selected. Otherwise the selected
             ' item is used.
             If ListBox2.Items.Count - 1 = 0 Then
@@ -510,6 +516,7 @@ Partial Public Class Form115
                 ado = 1
                 TextBox2.Text = ListBox2.SelectedItem
             End If
+            ado = 0
 
             query22 = "select * from treetable where acom = @acom "
             data_adapter22 = New System.Data.SqlClient.SqlDataAdapter(query22, CSUD)
