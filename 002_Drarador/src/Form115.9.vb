@@ -111,7 +111,7 @@ Partial Public Class Form115
                     qq = sss - ll
                     amok = 1
                 End If
-                If amok = 0 Then
+                If sss > ul And sss < ll Then
                     Exit Sub
                 End If
                 ul = CDbl(ul.ToString(countn))
