@@ -211,6 +211,7 @@ Partial Public Class Form116
             adapter31.Fill(dataset31)
 
             Dim j As Integer = dataset31.Tables(0).Rows.Count - 1
+            Dim oldImage As Image = Me.PictureBox1.Image
             ' The stored photo is used only when exactly one row matches. Otherwise the default
             ' file is loaded.
             If j = 0 Then
@@ -224,15 +225,16 @@ Partial Public Class Form116
                 ' pp1 is joined directly to the file name, so it must end with a path separator.
                 Me.PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Dim MyMemoryStream As New MemoryStream
             ' The image is re-encoded in its own format, so both sources reach the table the same
             ' way.
             PictureBox1.Image.Save(MyMemoryStream, PictureBox1.Image.RawFormat)
-            Dim MyData As Byte() = MyMemoryStream.GetBuffer
+            Dim MyData As Byte() = MyMemoryStream.ToArray
             MyMemoryStream.Close()
 
-            Dim MyConnection As New SqlConnection(CSUD)
+            Using MyConnection As New SqlConnection(CSUD)
             Dim CMD As New SqlCommand
             Dim SQLStat As String
 
@@ -242,6 +244,7 @@ Partial Public Class Form116
             MyConnection.Open()
             sqlcmd.ExecuteNonQuery()
             MyConnection.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1199")
