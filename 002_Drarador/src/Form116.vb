@@ -108,7 +108,7 @@ Partial Public Class Form116
                             DataGridView1.Rows(zz1).Selected = False
                         End If
                     ElseIf RadioButton7.Checked = True Then
-                        If new_aa1.Contains(v) Or new_aa2.Contains(v) Or new_aa3.Contains(v) Or new_aa4.Contains(v) Or new_aa5.Contains(v) Then
+                        If If(new_aa1, "").Contains(v) Or If(new_aa2, "").Contains(v) Or If(new_aa3, "").Contains(v) Or If(new_aa4, "").Contains(v) Or If(new_aa5, "").Contains(v) Then
                             DataGridView1.Rows(zz1).Selected = True
                             DataGridView1.FirstDisplayedScrollingRowIndex = zz1
                             mtgg = zz1
@@ -117,14 +117,14 @@ Partial Public Class Form116
                             DataGridView1.Rows(zz1).Selected = False
                         End If
                     End If
-                    ' Reaching the last row means there was no further match. The grid scrolls
-                    ' back to the top and mtgg is reset, so the next click starts over.
-                    If zz1 = cr11 Then
-                        DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                        mtgg = 0
-                    End If
                 Else
                     DataGridView1.Rows(zz1).Selected = False
+                End If
+                ' Reaching the last row means there was no further match. The grid scrolls
+                ' back to the top and mtgg is reset, so the next click starts over.
+                If zz1 = cr11 Then
+                    DataGridView1.FirstDisplayedScrollingRowIndex = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
@@ -462,7 +462,7 @@ Partial Public Class Form116
             End If
             ' In the earned-discount table (1003), a purchase takes the credit column. A purchase
             ' return, further down, takes the debit column.
-            If bills = "الحسمالمكتسب1003" And new_kind = "شراء" Or bills = "الحسمالمكتسب1003" And new_kind1 = "حسم شراء" Then
+            If bills = "الحسمالمكتسب1003" And new_kind = "شراء" Or bills = "الحسمالمكتسب1003" And new_kind <> "مرتجع شراء" And new_kind1 = "حسم شراء" Then
                 For k = 0 To kk32
                     data_row = asds.Tables(0).Rows(k)
                     rb = rb + 1
