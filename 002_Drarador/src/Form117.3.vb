@@ -87,7 +87,7 @@ Partial Public Class Form117
 
             ' The history number is the bar of the last row returned plus one, or 1 when history
             ' is empty. It is written before any transaction or posting row.
-            strSQL69 = "select * from history "
+            strSQL69 = "select * from history order by bar"
             data_adapter69 = New SqlDataAdapter(strSQL69, CSUD)
             data_set69 = New DataSet
             data_adapter69.Fill(data_set69)
@@ -176,9 +176,9 @@ Partial Public Class Form117
                         name2 = Modify_table(name2)
                         name2 = Modify_table(name2)
                         Call get_nannn(TextBox13.Text.Trim)
-                        Call insert_record("bond1", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, orderz, "", 1, namze, kind_m, Val(TextBox15.Text.Trim), 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
+                        Call insert_record("bond1", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, orderz, "", 1, namze, kind_m, 0, Val(TextBox15.Text.Trim), Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
                         Call insert_record3(name2, 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, Val(snnb1), "قيد", bb1, "", orderz, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                        Call insert_record5("daily", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", orderz, 0, 0, 0, "", Val(TextBox15.Text.Trim), 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                        Call insert_record5("daily", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", orderz, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
                     End If
 
@@ -285,9 +285,9 @@ Partial Public Class Form117
                         name2 = Modify_table(name2)
                         name2 = Modify_table(name2)
                         Call get_nannn(ComboBox11.Text.Trim)
-                        Call insert_record("bond1", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, orderz, "", 1, namze, kind_m, Label38.Text, 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
+                        Call insert_record("bond1", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, orderz, "", 1, namze, kind_m, 0, Label38.Text, Label38.Text, E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
                         Call insert_record3(name2, 0, Label38.Text, ComboBox11.Text, bb3, dtt1, Val(snnb1), "قيد", bb1, "", orderz, 0, 0, 0, "", 0, Label38.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                        Call insert_record5("daily", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", orderz, 0, 0, 0, "", Label38.Text, 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                        Call insert_record5("daily", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", orderz, 0, 0, 0, "", 0, Label38.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                     End If
 
                     ProgressBar1.Value = 90
