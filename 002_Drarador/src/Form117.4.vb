@@ -40,7 +40,7 @@ Partial Public Class Form117
                     ' gives 1.25.
                     d = CDec("1.0" & t1)
                 Else
-                    d = CDec("1." & t1)
+                    d = 1 + CDec(t1) / 100
 
                 End If
             ElseIf t2 = 2 Then
@@ -49,7 +49,7 @@ Partial Public Class Form117
                 Else
                     ' A 15 percent discount gives 100 - 15 = 85, read as 0.85.
                     Dim x As Decimal = (100 - t1)
-                    d = CDec("0." & x)
+                    d = x / 100
                 End If
             End If
             Return d
