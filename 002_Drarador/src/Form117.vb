@@ -343,7 +343,7 @@ Partial Public Class Form117
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A5150")
         Finally
-            msg1_117 = 5
+            msg1_117 = 0
             ProgressBar1.Value = "0"
         End Try
     End Sub
