@@ -8,7 +8,7 @@ Partial Public Class Form12
         ' A repeat call while xxxl = 1, k = h + 1 and the bill has lines only sets action = 1 and
         ' leaves the current bill shown.
         If xxxl = 1 And k = h + 1 And lin > -1 Then
-            action = 1 : Exit Sub
+            action = 1 : Cursor = Cursors.Default : Exit Sub
         End If
         xxxl = 1 : first = 1
         ' Steps the bill number back by one, e.g. "7" becomes 6; Val of an empty box gives 0, so
@@ -37,7 +37,7 @@ Partial Public Class Form12
         For Each field_info As FieldInfo In m_FieldInfos
             field_clause &= "," & field_info.DbName
             If field_info.DbName <> field_info.DisplayName Then _
-                field_clause &= "as [" & field_info.DisplayName & "]"
+                field_clause &= " as [" & field_info.DisplayName & "]"
 
         Next field_info
         field_clause = "select " & field_clause.Substring(1)
@@ -155,8 +155,8 @@ Partial Public Class Form12
         new_balance(TextBox2.Text.Trim(), TextBox1.Text)
         Label29.DataBindings.Clear()
         Label29.DataBindings.Add("text", data_table, "aco_bal")
-        If Val("aco_bal") <> 0 Then
-            drtot("aco_bal") = Format(Val("aco_bal"), Module1.count)
+        If Val(Label29.Text) <> 0 Then
+            Label29.Text = Format(Val(Label29.Text), Module1.count)
         End If
 
         If Val(TextBox6.Text) <> 0 Then
