@@ -59,7 +59,7 @@ Partial Public Class Form12
         For Each field_info As FieldInfo In m_FieldInfos
             query &= "," & field_info.DbName
             If field_info.DbName <> field_info.DisplayName Then _
-                query &= "as [" & field_info.DisplayName & "]"
+                query &= " as [" & field_info.DisplayName & "]"
         Next field_info
         ' Substring(1) drops the leading comma left by the first field.
         query = "select " & query.Substring(1)
@@ -225,8 +225,8 @@ Partial Public Class Form12
 
         '........
 
-        If Val("aco_bal") <> 0 Then
-            row.Item("aco_bal") = Format(Val("aco_bal"), count)
+        If Val(Label29.Text) <> 0 Then
+            Label29.Text = Format(Val(Label29.Text), count)
         End If
         If Val(TextBox6.Text) <> 0 Then
             TextBox6.Text = Format(Val(TextBox6.Text), count)
