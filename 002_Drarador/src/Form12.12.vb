@@ -205,8 +205,8 @@ Partial Public Class Form12
         new_balance(TextBox2.Text.Trim, TextBox1.Text)
         Label29.DataBindings.Clear()
         Label29.DataBindings.Add("text", data_table, "aco_bal")
-        If Val("aco_bal") <> 0 Then
-            dr("aco_bal") = Format(Val("aco_bal"), count)
+        If Val(Label29.Text) <> 0 Then
+            Label29.Text = Format(Val(Label29.Text), count)
         End If
         If Val(TextBox6.Text) <> 0 Then
             TextBox6.Text = Format(Val(TextBox6.Text), count)
@@ -528,7 +528,7 @@ Partial Public Class Form12
                 ElseIf RadioButton3.Checked Then
                     has = has + Val(DataGrid1.Item(ff, 4).ToString) * Val(DataGrid1.Item(ff, 5).ToString) / 100
 
-                ElseIf RadioButton4.Checked Then
+                ElseIf RadioButton4.Checked And Val(DataGrid1.Item(ff, 5).ToString) <> 0 Then
                     has = has + (Val(DataGrid1.Item(ff, 4).ToString) - (Val(DataGrid1.Item(ff, 4).ToString) / Val(DataGrid1.Item(ff, 5).ToString)))
 
                 End If
