@@ -104,13 +104,14 @@ Partial Public Class Form12
         oCmdInsert.Parameters.AddWithValue("@t31", If(t31, ""))
         oCmdInsert.Parameters.AddWithValue("@t32", If(t32, ""))
         oCmdInsert.Parameters.AddWithValue("@t33", If(t33, ""))
-        ' A failed insert is shown in a message box and not rethrown, so the caller carries on as
-        ' if the row was written.
+        ' A failed insert is shown in a message box and then rethrown, so the caller learns that
+        ' the row was not written.
         Try
             oCmd.Connection.Open()
             oCmdInsert.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1754")
+            Throw
         Finally
             ' Finally closes the connection whether the insert succeeded or failed.
             oCmd.Connection.Close()
@@ -292,6 +293,7 @@ Partial Public Class Form12
             oCmdInsert.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Drarador 05")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
