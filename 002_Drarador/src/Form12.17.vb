@@ -47,7 +47,7 @@ Partial Public Class Form12
         For Each field_info As FieldInfo In m_FieldInfos
             str &= ("," & field_info.DbName)
             If field_info.DbName <> field_info.DisplayName Then _
-            str = str & "as [" & field_info.DisplayName & "]"
+            str = str & " as [" & field_info.DisplayName & "]"
         Next field_info
 
         str = "select " & str.Substring(1)
@@ -307,6 +307,7 @@ Partial Public Class Form12
             Local_da.SelectCommand.Parameters.AddWithValue("@acom", "%" & Local_name & "%")
 
             Local_da.TableMappings.Add("Table", "treetable")
+            Local_ds = New DataSet
             Local_da.Fill(Local_ds)
 
             Local_dt = Local_ds.Tables("treetable")
@@ -398,10 +399,10 @@ Partial Public Class Form12
         Dim dddd, Str_ As String
         Dim oRow As DataRow
         Dim Local_da As System.Data.SqlClient.SqlDataAdapter
-        Dim dsp As Integer
-        Dim csp As Integer
+        Dim dsp As Decimal
+        Dim csp As Decimal
         Dim z As Integer
-        Dim r As Integer
+        Dim r As Decimal
         Dim ic As Integer
         ' The account name passes through Modify_table three times to give the name of that
         ' account's own table, which is queried below.
@@ -426,7 +427,7 @@ Partial Public Class Form12
             TextBox7.Focus()
             Exit Sub
         End If
-        ' dsp and csp are Integer, so each running sum is rounded to a whole number when stored.
+        ' dsp and csp are Decimal, so each running sum keeps fractional amounts.
         ' The balance is debt minus credit: debts of 500 and 200 against a credit of 150 give 550.
         For i = 0 To z
             oRow = hg.Tables(0).Rows(i)
@@ -452,7 +453,7 @@ Partial Public Class Form12
 
             Me.ListBox8.Items.Clear()
             For i = 0 To ic
-                oRow = data_set.Tables(0).Rows(i)
+                oRow = hg.Tables(0).Rows(i)
 
                 Me.ListBox8.Items.Add(oRow("serial"))
 
