@@ -31,9 +31,10 @@ Partial Public Class Form12
                     Dim k1, ol1 As Integer
                     Dim cc11 As String
 
-                    ' The search text always comes from row 0, column 0, whatever row is current.
-                    cc11 = DataGrid1(0, 0).ToString
+                    ' The search text comes from column 0 of the current row.
+                    cc11 = DataGrid1(r1, 0).ToString
                     ListBox1.Items.Clear()
+                    ListBox9.Items.Clear()
 
                     ' Empty text lists every item with mchek = 1. Other text lists only items
                     ' whose mcom contains it.
@@ -112,7 +113,7 @@ Partial Public Class Form12
                                 End If
                                 GroupBox3.Focus()
                                 TextBox10.Focus()
-                                TextBox10.Text = d
+                                TextBox10.Text = cc11
                                 Exit Sub
                             End If
                         End If
@@ -150,8 +151,9 @@ Partial Public Class Form12
                     Dim k1, ol1 As Integer
                     Dim cc11 As String
 
-                    cc11 = DataGrid1(0, 0).ToString
+                    cc11 = DataGrid1(r1, 0).ToString
                     ListBox1.Items.Clear()
+                    ListBox9.Items.Clear()
 
                     If cc11 = "" Then
                         query1 = "select * from treetable1 where mchek = 1 order by mname"
@@ -217,7 +219,7 @@ Partial Public Class Form12
                                 End If
                                 GroupBox3.Focus()
                                 TextBox10.Focus()
-                                TextBox10.Text = d
+                                TextBox10.Text = cc11
                                 Exit Sub
                             End If
                         End If
@@ -399,12 +401,18 @@ Partial Public Class Form12
 
         st = "select * from treetable where aend ='3' "
         Dim c As New SqlConnection(CSUD)
-        c.Open()
-        data_adapter = New SqlDataAdapter(st, CSUD)
-        data_set = New DataSet()
-        ' Any database error here is not caught, so it reaches the GroupBox1 VisibleChanged
-        ' handler that calls this.
-        data_adapter.Fill(data_set)
+        Try
+            c.Open()
+            data_adapter = New SqlDataAdapter(st, CSUD)
+            data_set = New DataSet()
+            ' Any database error here is shown in a message and the list is left empty.
+            data_adapter.Fill(data_set)
+        Catch exc As Exception
+            MsgBox(exc.Message, MsgBoxStyle.Exclamation, "DorroRio")
+            Exit Sub
+        Finally
+            c.Dispose()
+        End Try
 
         aa = data_set.Tables(0).Rows.Count - 1
 
@@ -499,7 +507,7 @@ Partial Public Class Form12
             data_set35 = New DataSet()
             data_adapter35.Fill(data_set35)
             kk35 = data_set35.Tables(0).Rows.Count - 1
-            If kk35 > 0 Then
+            If kk35 >= 0 Then
                 For rj = 0 To kk35
                     data_row35 = data_set35.Tables(0).Rows(rj)
                     ' Val returns 0 for text that does not start with a number, so such rows all
