@@ -298,6 +298,7 @@ Partial Public Class Form12
             data_adapte2.Fill(data_set2)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4969")
+            Exit Sub
         End Try
         Dim i As Integer
         For i = 0 To data_set2.Tables("treetable1").Rows.Count - 1
@@ -403,6 +404,7 @@ Partial Public Class Form12
         data_adapter.TableMappings.Add("Table", "unites")
         data_set1 = New DataSet
         data_adapter.Fill(data_set1)
+        connection1.Close()
         itemcount1 = data_set1.Tables("unites").Rows.Count - 1
         If itemcount1 < 0 Then
         Else
