@@ -83,7 +83,7 @@ Partial Public Class Form12
                 kk2 = data_set2.Tables(0).Rows.Count - 1
                 For n = 0 To kk2
                     data_row2 = data_set2.Tables(0).Rows(n)
-                    If i = 0 Then
+                    If n = 0 Then
                         ComboBox19.Items.Add("")
                     End If
                     ComboBox19.Items.Add(data_row2("mklfa2"))
@@ -300,10 +300,10 @@ Partial Public Class Form12
                             ' invoice's lines.
                             If urank >= data_row19("brank") Then
                                 Label116.Visible = False
-                                Label14.Enabled = True
-                                Label15.Enabled = True
-                                MenuItem4.Enabled = True
-                                Label44.Enabled = True
+                                Label14.Enabled = (urebuyd <> 0)
+                                Label15.Enabled = (urebuyu <> 0)
+                                MenuItem4.Enabled = (urebuyu <> 0)
+                                Label44.Enabled = (urebuyp <> 0)
                                 now_orderz = data_row19("orderz")
                                 TextBox2.Text = data_row19("acount")
                                 TextBox7.Text = data_row19("scubnum")
@@ -354,8 +354,6 @@ Partial Public Class Form12
                                 DateTimePicker1.Text = data_row19("bdate")
                                 Label78.Text = data_row19("bname")
 
-                                Label2.Text = Val(TextBox6.Text) + Val(Label23.Text)
-
                                 cr1 = kk19
 
 
@@ -392,6 +390,8 @@ Partial Public Class Form12
                                     Label23.Text = "0000"
 
                                 End If
+
+                                Label2.Text = Val(TextBox6.Text) + Val(Label23.Text)
 
                                 If Label2.Text = "" Then
                                     bib = 0
