@@ -139,15 +139,55 @@ Partial Public Class Form12
 			data_set10 = New DataSet()
 			data_adapter10.Fill(data_set10)
 			kk10 = data_set10.Tables(0).Rows.Count - 1
-			' kk10 is the row count minus one, so 0 means exactly one exact match. This branch
-			' writes only the code and the unit.
+			' kk10 is the row count minus one, so 0 means exactly one exact match. A row with no
+			' price yet is filled the same way as the single partial match below; a priced row (one
+			' picked from the list, or a price the user typed) comes back here on every cell change
+			' and keeps its price.
 			If kk10 = 0 Then
 				data_row10 = data_set10.Tables(0).Rows(kk10)
 				new_mat(data_row10("mcom"))
 				new_matprice(data_row10("mcom"), 1)
 				defult_price(data_row10("mcom"), TextBox2.Text)
-				DataGrid1.Item(t, 0) = data_row10("mcom")
-				DataGrid1.Item(t, 2) = data_row10("unite1")
+				Try
+					DataGrid1.Item(t, 0) = data_row10("mcom")
+					DataGrid1.Item(t, 2) = data_row10("unite1")
+					If Val(DataGrid1.Item(t, 3).ToString) = 0 Then
+						DataGrid1.Item(t, 3) = pmony2
+						DataGrid1.Item(t, 4) = pmony2 * DataGrid1.Item(t, 1)
+						If discou = "" Then
+							discou = 0
+						End If
+						If use_valid = 1 Then
+							If ch1 = 1 Then
+								If DataGrid1.Item(t, 5) = 0 Then
+									DataGrid1.Item(t, 5) = discou
+								End If
+								DataGrid1.Item(t, 6) = Val(DataGrid1.Item(t, 4).ToString) - Val(DataGrid1.Item(t, 5).ToString) * Val(DataGrid1.Item(t, 4).ToString) / 100
+							Else
+								If ch1 = 0 Then
+									If Val(DataGrid1.Item(t, 4).ToString) > 0 Then
+										DataGrid1.Item(t, 6) = Val(DataGrid1.Item(t, 4).ToString) - Val(DataGrid1.Item(t, 5).ToString)
+									End If
+								End If
+							End If
+						ElseIf use_kind = 0 Then
+							If DataGrid1.Item(t, 5) = 0 Then
+								DataGrid1.Item(t, 5) = discou
+							End If
+							If ch1 = 1 Then
+								DataGrid1.Item(t, 6) = Val(DataGrid1.Item(t, 4).ToString) - Val(DataGrid1.Item(t, 5).ToString) * Val(DataGrid1.Item(t, 4).ToString) / 100
+							Else
+								If ch1 = 0 Then
+									If Val(DataGrid1.Item(t, 4).ToString) > 0 Then
+										DataGrid1.Item(t, 6) = Val(DataGrid1.Item(t, 4).ToString) - Val(DataGrid1.Item(t, 5).ToString)
+									End If
+								End If
+							End If
+						End If
+					End If
+				Catch ex As Exception
+					MessageBox.Show(ex.Message)
+				End Try
 			Else
 				strSQL11 = "select * from treetable1 where mchek = 1 and mcom like '%' + @mcom + '%' order by mfraction"
 				strSQL17 = "select * from treetable1 where mchek = 1 and mcom like '%' + @mcom + '%' order by mname"
