@@ -22,10 +22,11 @@ Partial Public Class Form12
     Public Sub update_record1(ByVal table_name As String, ByVal t1 As Decimal, ByVal t2 As Decimal, ByVal t3 As String, _
                                    ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As Integer, ByVal t9 As String, ByVal t10 As String)
         ' Table and column names cannot be SQL parameters, so they are spliced in as given. The
-        ' Decimal and Integer values go in as quoted text formatted with the current culture.
+        ' Decimal values go in as quoted text formatted with the invariant culture, and the Integer
+        ' value as quoted text formatted with the current culture.
         Dim StrSql As String = "update " & table_name & " set  " & _
-                           "debt = '" & t1 & "'" & ", " & _
-                           "credit = '" & t2 & "'" & ", " & _
+                           "debt = '" & t1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "'" & ", " & _
+                           "credit = '" & t2.ToString(System.Globalization.CultureInfo.InvariantCulture) & "'" & ", " & _
                            "acount = @t3" & ", " & _
                            "declaration = @t4" & ", " & _
                            "dedate = @t5" & ", " & _
