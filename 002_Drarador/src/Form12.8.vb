@@ -140,6 +140,11 @@ Partial Public Class Form12
 
                 TextBox2.Focus()
             End If
+            DataGrid1.DataSource = Nothing
+            ListBox3.Items.Clear()
+            ListBox7.Items.Clear()
+            ListBox13.Items.Clear()
+            lin = -1
             Cursor = Cursors.Default
             Return
         End If
@@ -212,7 +217,7 @@ Partial Public Class Form12
         new_balance(TextBox2.Text.Trim, TextBox1.Text)
         Label29.DataBindings.Clear()
         Label29.DataBindings.Add("text", data_table, "aco_bal")
-        If Val("aco_bal") <> 0 Then row4.Item("aco_bal") = Format(Val("aco_bal"), count)
+        If Val(Label29.Text) <> 0 Then Label29.Text = Format(Val(Label29.Text), count)
         If Val(TextBox6.Text) <> 0 Then TextBox6.Text = Format(Val(TextBox6.Text), count)
         If Val(TextBox8.Text) <> 0 Then TextBox8.Text = Format(Val(TextBox8.Text), count)
         ' The payment way and account are kept as loaded.
