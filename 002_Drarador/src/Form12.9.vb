@@ -187,7 +187,7 @@ Partial Public Class Form12
                             data_row19("fdiscount") = (0)
                         End If
 
-                        If data_row19("transport") <> 0 Then
+                        If Val(data_row19("transport")) <> 0 Then
                             data_row19("transport") = Format(Val(data_row19("transport")), count)
                         Else
                             data_row19("transport") = (0)
