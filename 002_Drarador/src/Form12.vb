@@ -364,5 +364,5 @@ Partial Public Class Form12
     ''' straight to user32 and switches the active input keyboard layout, which changes the
     ''' characters produced by the keys typed into this form's text boxes.
     ''' </summary>
-    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 End Class
