@@ -45,6 +45,7 @@ Partial Public Class Form120
                     ' second loop can use the row index as the image index.
                     Me.ImageList1.Images.Add("myPhoto", System.Drawing.Bitmap.FromStream(ms))
                 Catch ex As Exception
+                    Me.ImageList1.Images.Add("myPhoto", New System.Drawing.Bitmap(1, 1))
                 End Try
             Next
             For kk6 = 0 To kk20
