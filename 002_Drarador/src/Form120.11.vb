@@ -83,7 +83,10 @@ Partial Public Class Form120
                     If kk4 = 0 Then
                         data_row4 = data_set4.Tables(0).Rows(kk4)
                         data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                        data_adapter3.SelectCommand.Parameters.AddWithValue("@hamza1", qt)
+                        data_adapter3.SelectCommand.Parameters.AddWithValue("@hamza15", If(user_name, ""))
                         data_set3 = New DataSet
+                        data_adapter3.Fill(data_set3)
                         date_print = Format(data_row4("dedate"), "yyyy/MM/dd")
                     End If
 
@@ -248,7 +251,7 @@ Partial Public Class Form120
             ' The image is re-encoded in its own format and written as the one row of hamzaphp.
             Dim ms1 As MemoryStream = New MemoryStream()
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
-            Dim data As Byte() = ms1.GetBuffer()
+            Dim data As Byte() = ms1.ToArray()
             ms1.Close()
             Dim sqlcon1 As New SqlConnection(CSUD)
             Dim cmm1 As SqlCommand = New SqlCommand
@@ -434,6 +437,7 @@ Partial Public Class Form120
                 erorr120 = 0
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "تنبيه")
         End Try
 
     End Sub
