@@ -125,7 +125,9 @@ Partial Public Class Form120
                 Dim data As Byte() = data_set20.Tables(0).Rows(kk20)("photo")
                 ' The stream stays open because GDI+ needs it for as long as the Image lives.
                 Dim mem As New MemoryStream(data)
+                Dim oldImg As Image = PictureBox5.Image
                 PictureBox5.Image = Image.FromStream(mem)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 data_row20 = data_set20.Tables(0).Rows(kk20)
                 TextBox4.Text = data_row20.Item("taa05")
                 Label15.Text = data_row20.Item("taa01")
@@ -219,13 +221,13 @@ Partial Public Class Form120
         Try
             Dim o As String
             cr11 = -1
-            ' The scan stops at the first exception, whether from a row index past the grid's end
-            ' or a cell that holds Nothing. cr11 keeps the last non-blank match found before that,
-            ' and stays -1 if none was found.
+            ' The scan stops at the first exception, such as a row index past the grid's end.
+            ' Cells that hold Nothing are skipped. cr11 keeps the last non-blank match found before
+            ' that, and stays -1 if none was found.
             For i = 0 To 1000
                 ' Cells(2) is the third column by position, not by name.
                 o = DataGridView1.Rows(i).Cells(2).Value
-                If o.Trim <> "" Then
+                If o IsNot Nothing AndAlso o.Trim <> "" Then
                     cr11 = i
                 End If
             Next
