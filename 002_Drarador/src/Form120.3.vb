@@ -138,11 +138,11 @@ Partial Public Class Form120
 951:
                 ElseIf DataGridView1.Rows(uu).Cells("Column2").Value.ToString.Contains("%") And uu > 0 Then
                     ' A percent entry backs a net amount out of the previous row's credit. "15%"
-                    ' gives Val 15, then the string "1.15", so a credit of 230 becomes 230 / 1.15
+                    ' gives Val 15, then the divisor 1.15, so a credit of 230 becomes 230 / 1.15
                     ' = 200.
                     treemain = DataGridView1.Rows(uu - 1).Cells("Column1").Value.ToString
                     carry4 = Val(DataGridView1.Rows(uu).Cells("Column2").Value.ToString)
-                    carry4 = "1." & carry4
+                    carry4 = 1 + carry4 / 100
                     carray = treemain / carry4
                     ' Format rounds to the countn pattern, and the text is converted back to
                     ' Decimal.
@@ -409,7 +409,7 @@ Partial Public Class Form120
                         data_row3 = data_set3.Tables(0).Rows(kk3)
                         DataGridView1.Rows(uu).Cells("Column16").Value = data_row3("aname")
                         DataGridView1.Rows(uu).Cells("Column9").Value = data_row3("trea24")
-                    End If
+                    Else
                     strSQL3 = "select * from treetable where aname like '%' + @adrp + '%' AND cchek <> 2 order by aname asc"
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
                     data_adapter3.SelectCommand.Parameters.AddWithValue("@adrp", adrp)
@@ -431,6 +431,7 @@ Partial Public Class Form120
                         TextBox10.Select()
                         DataGridView1.Rows(uu).Cells("Column13").Value = ""
                         Exit Sub
+                    End If
                     End If
                 End If
             ElseIf zx = 9 Then
@@ -463,7 +464,7 @@ Partial Public Class Form120
                 ' alternatives.
                 strSQL3 = "select * from mklfa where mklfa2 = @adrk and mklfa8 ='1' or mklfa10 = @adrk and mklfa8 ='1'"
                 data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
-                data_adapter3.SelectCommand.Parameters.AddWithValue("@adrk", adrk)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@adrk", If(zx = 13, adrm2, adrk))
                 data_set3 = New DataSet()
                 data_adapter3.Fill(data_set3)
                 kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -475,7 +476,7 @@ Partial Public Class Form120
                 Else
                     strSQL3 = "select * from mklfa where mklfa2 like '%' + @adrk + '%' and mklfa8 ='1' or mklfa10 like '%' + @adrk + '%' and mklfa8 ='1'"
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
-                    data_adapter3.SelectCommand.Parameters.AddWithValue("@adrk", adrk)
+                    data_adapter3.SelectCommand.Parameters.AddWithValue("@adrk", If(zx = 13, adrm2, adrk))
                     data_set3 = New DataSet()
                     data_adapter3.Fill(data_set3)
                     kk3 = data_set3.Tables(0).Rows.Count - 1
