@@ -188,6 +188,7 @@ Partial Public Class Form120
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
             Column10.Items.Clear()
+            Column11.Items.Clear()
             ' Column10 and Column11 are filled side by side from each drarador026 row, so their
             ' item positions match.
             For i = 0 To kk2
