@@ -229,6 +229,7 @@ Partial Public Class Form120
                     ToolStripButton1_Click(sender, e)
                 Else
                     hlaa = "n"
+                    Me.Cursor = Cursors.Default
                     MsgBox("لم يتم حفظ القيد الرجاء التحقق منه", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     ' Reset so the next attempt starts without the earlier failure flag.
                     erorr120 = 0
@@ -331,6 +332,7 @@ Partial Public Class Form120
         Catch ex As Exception
 
             ' Any exception in the whole save or update flow ends here, with code A5664.
+            Me.Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5664")
         End Try
     End Sub
@@ -451,8 +453,8 @@ Partial Public Class Form120
                     chk_2 = ""
                 End Try
 
-                ' A row is removed when both text cells are empty and either sum is zero.
-                If (sum_1 = 0 And chk_1 = "" And chk_2 = "") Or (sum_2 = 0 And chk_1 = "" And chk_2 = "") Then
+                ' A row is removed when both text cells are empty and both sums are zero.
+                If (sum_1 = 0 And chk_1 = "" And chk_2 = "") And (sum_2 = 0 And chk_1 = "" And chk_2 = "") Then
 
                     ' dooff120 is 2 only while a row is being removed, and it is put back to 1
                     ' afterwards, also in the catch.
