@@ -60,7 +60,7 @@ Partial Public Class Form120
                     h9 = ""
                 End Try
                 If h9 = "" Then
-                    MsgBox("لا يمنك حفظ السند الرجاء التحقق من الحساب " & DataGridView1.Rows(oo).Cells("Column7").Value.ToString, MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    MsgBox("لا يمنك حفظ السند الرجاء التحقق من الحساب " & Convert.ToString(DataGridView1.Rows(oo).Cells("Column7").Value), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     Exit Sub
                 Else
                     ' h9 is non-empty here, but a whitespace-only value skips the checks below,
