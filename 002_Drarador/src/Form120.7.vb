@@ -28,7 +28,7 @@ Partial Public Class Form120
 
     ''' <summary>
     ''' Saves the grid as one journal voucher in three stages, each in its own Try. A failure sets
-    ''' erorr120 to 1 and shows its code (A5333, A5334, R1221), but the later stages still run.
+    ''' erorr120 to 1 and shows its code (A5333, A5334, R1221), and a failure in the first two stages stops the later ones.
     ''' </summary>
     Sub savee()
         Try
@@ -60,6 +60,7 @@ Partial Public Class Form120
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5333")
             erorr120 = 1
+            Return
         End Try
 
 
@@ -90,6 +91,7 @@ Partial Public Class Form120
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5334")
             erorr120 = 1
+            Return
         End Try
 
 
@@ -226,7 +228,7 @@ Partial Public Class Form120
                     End If
                     ' bond1 keeps both the original amounts and the converted dd11b and cc11b,
                     ' plus the erly and draft2 markers.
-                    insert_record("bond1", Val(DataGridView1.Rows(iii).Cells("Column1").Value), Val(DataGridView1.Rows(iii).Cells("Column2").Value), DataGridView1.Rows(iii).Cells("Column13").Value, DataGridView1.Rows(iii).Cells("Column3").Value, date1, new_number, "قيد", TextBox1.Text.Trim, "", ComboBox3.Text, Val(TextBox6.Text.Trim), user_name, DomainUpDown1.Text, "", orderz, cccx, 0, namze, kind_m, dd11b, cc11b, Val(DataGridView1.Rows(iii).Cells("Column4").Value), DataGridView1.Rows(iii).Cells("Column5").Value.ToString, dddx, DataGridView1.Rows(iii).Cells("Column7").Value.ToString, DataGridView1.Rows(iii).Cells("Column8").Value.ToString, ComboBox1.Text, ToolStripComboBox2.Text.Trim, ToolStripComboBox4.Text, "", book_user1, ser_number1, dnote1, boor_m, tty, Mgar_cancel, boor_num1, boor_exchange, vat_kk, erly, RichTextBox1.Text.Trim, draft2, "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    insert_record("bond1", Val(DataGridView1.Rows(iii).Cells("Column1").Value), Val(DataGridView1.Rows(iii).Cells("Column2").Value), DataGridView1.Rows(iii).Cells("Column13").Value, DataGridView1.Rows(iii).Cells("Column3").Value, date1, new_number, "قيد", TextBox1.Text.Trim, "", ComboBox3.Text, Val(TextBox6.Text.Trim), user_name, DomainUpDown1.Text, "", orderz, cccx, 0, namze, kind_m, dd11b, cc11b, Val(DataGridView1.Rows(iii).Cells("Column4").Value), Convert.ToString(DataGridView1.Rows(iii).Cells("Column5").Value), dddx, DataGridView1.Rows(iii).Cells("Column7").Value.ToString, DataGridView1.Rows(iii).Cells("Column8").Value.ToString, ComboBox1.Text, ToolStripComboBox2.Text.Trim, ToolStripComboBox4.Text, "", book_user1, ser_number1, dnote1, boor_m, tty, Mgar_cancel, boor_num1, boor_exchange, vat_kk, erly, RichTextBox1.Text.Trim, draft2, "", "", "", "", "", "", "", "", "", "", "", "", "")
                     ' A draft (draft1 not 0) is stored in bond1 only. It never reaches the account
                     ' ledger or the daily journal.
                     If draft1 <> 0 Then Continue For
