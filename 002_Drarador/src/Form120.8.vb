@@ -370,7 +370,7 @@ Partial Public Class Form120
                 If data_row3.Item("credeb") = 1 Then
 
                     depdt = Val(data_row3.Item("depo"))
-                    If depdt >= old_debd Then
+                    If old_debd > depdt Then
                         Dim xs As DialogResult
                         xs = MessageBox.Show("لفد تجاوز الحساب " & t1 & " الاعتماد المخصص", "تنبيه", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign)
                         If xs <> DialogResult.OK Then
@@ -388,7 +388,7 @@ Partial Public Class Form120
                     If old_debd < 0 Then
                         big = Math.Abs(big)
                         old_debd = Math.Abs(old_debd)
-                        If big >= old_debd Then
+                        If old_debd > big Then
                             MessageBox.Show("لفد تجاوز الحساب " & t1 & " الاعتماد المخصص", "تنبيه", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign)
 
                         End If
