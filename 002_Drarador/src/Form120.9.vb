@@ -226,13 +226,14 @@ Partial Public Class Form120
 
                 ' When ucda is 1, a voucher owned by another user is not shown. Instead the user's
                 ' own vouchers below (btm = 1) or above (btm = 2) the requested number are read,
-                ' and the last row returned is used. With no such voucher the requested number
-                ' stays in the box and nothing else is loaded.
+                ' ordered so the last row returned is the nearest one, and that voucher's lines are
+                ' loaded. With no such voucher the requested number stays in the box and nothing
+                ' else is loaded.
                 If ucda = 1 And user_name <> data_row24.Item("bname") Then
                     If btm = 1 Then
-                        strSQL24 = "select * from bond1 where bname = @bname and bnumber < @bnumber "
+                        strSQL24 = "select * from bond1 where bname = @bname and bnumber < @bnumber order by bnumber "
                     ElseIf btm = 2 Then
-                        strSQL24 = "select * from bond1 where bname = @bname and bnumber > @bnumber "
+                        strSQL24 = "select * from bond1 where bname = @bname and bnumber > @bnumber order by bnumber desc "
                     End If
                     data_adapter24 = New SqlDataAdapter(strSQL24, CSUD)
                     data_adapter24.SelectCommand.Parameters.AddWithValue("@bname", user_name & "")
@@ -241,6 +242,13 @@ Partial Public Class Form120
                     data_adapter24.Fill(data_set24)
                     kk24 = data_set24.Tables(0).Rows.Count - 1
                     If kk24 >= 0 Then
+                        data_row24 = data_set24.Tables(0).Rows(kk24)
+                        strSQL24 = "select * from bond1 where bnumber = @bnumber "
+                        data_adapter24 = New SqlDataAdapter(strSQL24, CSUD)
+                        data_adapter24.SelectCommand.Parameters.AddWithValue("@bnumber", CStr(data_row24.Item("bnumber")))
+                        data_set24 = New DataSet
+                        data_adapter24.Fill(data_set24)
+                        kk24 = data_set24.Tables(0).Rows.Count - 1
                         data_row24 = data_set24.Tables(0).Rows(kk24)
                     Else
                         MsgBox("عذراً لا يوجد سندات خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
