@@ -225,10 +225,9 @@ Partial Public Class Form123
 
                 End If
 
-                ' Focus() is a method call. This branch depends on whether focus could move to
-                ' TabPage2, not on which tab is showing. When it succeeds but Panel1 is disabled,
-                ' nothing is deleted.
-                If TabPage2.Focus Then
+                ' This branch follows the tab that is showing. When TabPage2 is shown but Panel1
+                ' is disabled, nothing is deleted.
+                If TabControl1.SelectedTab Is TabPage2 Then
                     If Panel1.Enabled = True Then
                         delet_grup()
 
@@ -338,6 +337,7 @@ Partial Public Class Form123
             End If
 
             delet_record10("employee", "ecom", selected_mat)
+            If delet_record10_failed Then Exit Sub
             ' The table to drop is named by passing the card code through Modify_table three times
             ' in a row.
             nname = Modify_table(selected_mat)
@@ -385,7 +385,10 @@ Partial Public Class Form123
             oCmd.Connection.Close()
         End Try
     End Sub
+    Private delet_record10_failed As Boolean
+
     Sub delet_record10(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
+        delet_record10_failed = False
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         ' Only the value is parameterised. The table and column names are joined into the
@@ -400,6 +403,7 @@ Partial Public Class Form123
             ' Errors are shown and then swallowed, so callers carry on, for example reloading the
             ' tree, even when nothing was deleted.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1443")
+            delet_record10_failed = True
 
         Finally
             oCmd.Connection.Close()
