@@ -81,14 +81,14 @@ Partial Public Class Form123
 
     Private Sub Label151_Click(sender As System.Object, e As System.EventArgs) Handles Label151.Click
         Dim zza As Integer
-        ' With text, this reruns the live search. With no text, it lists every row with aend '1'
+        ' With text, this reruns the live search. With no text, it lists every row with aend '3'
         ' or '2'.
         If TextBox69.Text.Trim <> "" Then
             TextBox69_TextChanged(sender, e)
 
         Else
             ListBox9.Items.Clear()
-            strSQL1 = "select * from treetable where aend = '1' AND cchek = 0 or aend = '2' AND cchek = 0 OR aend = '1' AND cchek = 1 OR aend = '2' AND cchek = 1 order by aname asc"
+            strSQL1 = "select * from treetable where aend = '3' AND cchek = 0 or aend = '2' AND cchek = 0 OR aend = '3' AND cchek = 1 OR aend = '2' AND cchek = 1 order by aname asc"
             data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
             data_set1 = New DataSet
             data_adapter1.Fill(data_set1)
