@@ -29,8 +29,8 @@ Partial Public Class Form123
             ' "N" in Label149 means no increment key is held, so no delete is run.
             If Label149.Text <> "N" Then
                 delet_record1("libraa23", "taa01", Label149.Text)
+                MsgBox("لقد تم حذف الزيادة الحالية بنجاح", vbInformation + vbMsgBoxRight + vbOKOnly, "تنبيه")
             End If
-            MsgBox("لقد تم حذف الزيادة الحالية بنجاح", vbInformation + vbMsgBoxRight + vbOKOnly, "تنبيه")
             lode_ListView2()
         Catch EX As Exception
             MsgBox(EX.Message, vbExclamation + vbOKOnly, "DorroRio - A5164")
@@ -50,9 +50,10 @@ Partial Public Class Form123
             oCmd.Connection.Open() 'Open the connection
             exe_update_record.ExecuteNonQuery() 'Run the command
         Catch ex As Exception 'If there is an error then tell me about it
-            ' The error is shown here and not rethrown, so the caller carries on after a failed
-            ' delete.
+            ' The error is shown here and then rethrown, so the caller does not carry on after a
+            ' failed delete.
             MsgBox(ex.Message, vbExclamation + vbOKOnly, "DorroRio - A5165")
+            Throw
         Finally
             ' Runs even when Open fails.
             oCmd.Connection.Close() 'At the end close the connection
