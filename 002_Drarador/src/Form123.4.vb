@@ -101,9 +101,10 @@ Partial Public Class Form123
             oCmd.Connection.Open()
             cmm.ExecuteNonQuery()
         Catch ex As Exception
-            ' A failure ends here with a message and is not rethrown, so the caller goes on and
-            ' shows its success message either way.
+            ' A failure is shown here and rethrown, so the caller does not show its success
+            ' message.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5166")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -128,9 +129,10 @@ Partial Public Class Form123
             cmm.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' As in update_record20c, a failure is only shown here and the caller still reports
-            ' success.
+            ' As in update_record20c, a failure is shown here and rethrown, so the caller does not
+            ' report success.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5163")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -143,6 +145,7 @@ Partial Public Class Form123
             Dim h As String
             ' Only the last selected item survives the loop. Subitem 1 carries the amount, 2 the
             ' date and 3 the taa01 key, the same fields the save handler writes back.
+            If ListView2.SelectedItems.Count = 0 Then Exit Sub
             For Each item As ListViewItem In ListView2.SelectedItems
                 x_id = item.SubItems(1).Text.Trim
                 x_date = item.SubItems(2).Text.Trim
