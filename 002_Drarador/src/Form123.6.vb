@@ -140,9 +140,10 @@ Partial Public Class Form123
             oCmd.Connection.Open()
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so a caller looping over rows keeps going
-            ' and rows already updated stay changed.
+            ' Errors are shown here and then rethrown, so a caller looping over rows stops; rows
+            ' already updated stay changed.
             MsgBox(ex.Message, 48, "DorroRio - A4039")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
