@@ -187,7 +187,7 @@ Partial Public Class Form123
             TextBox3.Text = ""
             TextBox3.Select()
             TextBox3.Focus()
-        ElseIf e.KeyChar = ChrW(Keys.Escape) Then
+        ElseIf e.KeyChar = ChrW(Keys.Enter) Then
             ListBox1.Select()
             ListBox1.Focus()
         End If
