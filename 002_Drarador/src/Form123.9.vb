@@ -85,11 +85,6 @@ Partial Public Class Form123
                     If data_row11("taa83") = "1" Then CheckBox8.Checked = True : chhh8 = "1" Else CheckBox8.Checked = False : chhh8 = "0"
 
 
-                    CheckBox4.Checked = False : chhh4 = "0"
-                    CheckBox5.Checked = False : chhh5 = "0"
-                    CheckBox6.Checked = False : chhh6 = "0"
-                    CheckBox7.Checked = False : chhh7 = "0"
-
                     ' An agent value outside "0" to "3" changes no radio button, so the previous
                     ' employee's choice stays selected.
                     If data_row11("agent") = "0" Then
@@ -226,8 +221,11 @@ Partial Public Class Form123
                 data_adapter10.Fill(data_set10)
                 kk10 = data_set10.Tables(0).Rows.Count - 1
             Catch ex As Exception
-                ' If the query fails, the grid and totals keep their earlier contents and no
-                ' message is shown.
+                ' If the query fails, the grid and totals are cleared and the message is shown.
+                DataGridView1.Rows.Clear()
+                Label69.Text = "" : Label73.Text = "" : Label68.Text = "" : Label71.Text = ""
+                Label64.Text = "" : Label45.Text = ""
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2969")
                 Exit Sub
             End Try
 
