@@ -196,7 +196,7 @@ Public Class Form124
             ' counts as 0.
             If Val(TextBox1.Text.Trim) > 0 And TextBox2.Text.Trim = "" Then
                 MsgBox("يرجى ادخال اسم حساب للعمولة", 64 + 524288, "تنبيه")
-                TextBox3.Focus()
+                TextBox2.Focus()
                 Exit Sub
             End If
             ' Negative multipliers are stored as 0. The value is used as a plain multiplier, as in
@@ -227,6 +227,7 @@ Public Class Form124
                 ' Arguments are positional: taa01 and taa02 get 0, then name, foreign name,
                 ' multiplier, card account, commission account, cap, order and branch, and taa11
                 ' to taa50 get empty strings.
+                Try
                 insert_record003("drarador021", 0, 0, TextBox3.Text.Trim, TextBox4.Text.Trim, _
                               Val(TextBox1.Text.Trim), TextBox11.Text.Trim, TextBox2.Text.Trim, Val(TextBox6.Text.Trim), Val(TextBox5.Text.Trim), _
                               ComboBox12.Text, "", "", "", "", "", "", "", "", "", "", _
@@ -234,6 +235,9 @@ Public Class Form124
                           "", "", "", "", "", "", "", "", "", "", _
                           "", "", "", "", "", "", "", "", "", "")
 
+                Catch
+                    Exit Sub
+                End Try
                 MsgBox("لقد تم إضافة البطاقة بنجاح", 64 + 524288, "تنبيه")
                 ' After an insert the form returns to new-card mode with the next order number.
                 ToolStripButton1_Click(sender, e)
@@ -259,6 +263,7 @@ Public Class Form124
                 ' Label6 holds a serial here, because the N case is handled in the other branch.
                 Dim ser1 As Integer = Label6.Text
                 ' Same argument order as the insert, with the serial selecting the row.
+                Try
                 update_record("drarador021", ser1, 0, 0, TextBox3.Text.Trim, TextBox4.Text.Trim, _
                               Val(TextBox1.Text.Trim), TextBox11.Text.Trim, TextBox2.Text.Trim, Val(TextBox6.Text.Trim), Val(TextBox5.Text.Trim), _
                               ComboBox12.Text, "", "", "", "", "", "", "", "", "", "", _
@@ -266,6 +271,9 @@ Public Class Form124
                           "", "", "", "", "", "", "", "", "", "", _
                           "", "", "", "", "", "", "", "", "", "")
 
+                Catch
+                    Exit Sub
+                End Try
                 MsgBox("لقد تم تعديل البطاقة بنجاح", 64 + 524288, "تنبيه")
                 ' Only the grid is reloaded, so Label6 keeps the serial and later saves keep
                 ' updating this card.
@@ -318,19 +326,20 @@ Public Class Form124
         Next
         oCmd3.Parameters.AddWithValue("@serial", SER1.ToString())
 
-        ' Errors are shown here and not rethrown, so the caller receives no sign of failure.
+        ' Errors are shown here and then rethrown to the caller.
         Try
             oCmd.Connection.Open()
             oCmd3.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2995")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     ''' <summary>
     ''' Inserts one row with no column list, so the 50 values must match the table's columns in
-    ''' order. Errors are shown here and not rethrown.
+    ''' order. Errors are shown here and then rethrown.
     ''' </summary>
     Public Sub insert_record003(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, _
                                 ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, _
@@ -360,6 +369,7 @@ Public Class Form124
             thisCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2993")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -373,7 +383,11 @@ Public Class Form124
         ' In new-card mode there is no stored row, so confirming the delete does nothing.
         If Label6.Text = "N" Then Exit Sub
         ' Deletes by serial, the key Label6 received when the row was loaded.
-        delet_record4("drarador021", "serial", Label6.Text)
+        Try
+            delet_record4("drarador021", "serial", Label6.Text)
+        Catch
+            Exit Sub
+        End Try
         MsgBox("تم حذف البطاقة بنجاح", 64 + 524288, "تنبيه")
         ToolStripButton1_Click(sender, e)
     End Sub
@@ -391,6 +405,7 @@ Public Class Form124
             oCmd3.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2996")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
