@@ -49,6 +49,7 @@ Public Class Form127
     Private nnb, bba, chkk As Integer
     Private boi, dtt1, dtt2, dtt3 As String
     Private nnc As String
+    Private saved_ok As Boolean
     Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
         Close()
     End Sub
@@ -138,6 +139,7 @@ Public Class Form127
             ToolStripTextBox1.Text = nnb
             ' "n" makes Save insert rather than replace.
             boi = "n"
+            bba = 0
             ToolStripLabel4.Text = user_name
             TextBox8.Text = ""
             TextBox2.Text = ""
@@ -201,17 +203,20 @@ Public Class Form127
             dtt1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             dtt2 = Format(DateTimePicker2.Value, "yyyy/MM/dd")
             dtt3 = Format(DateTimePicker3.Value, "yyyy/MM/dd")
-            ' With neither box ticked, chkk keeps the value from the previous save in this form.
+            ' With neither box ticked, chkk is 0.
             If CheckBox1.Checked = True Then
                 chkk = 1
             ElseIf CheckBox2.Checked = True Then
                 chkk = 2
+            Else
+                chkk = 0
             End If
+            saved_ok = False
             ' A new voucher resets the form afterwards so the box shows the following number. An
             ' edited one stays on screen.
             If boi = "n" Then
                 saave()
-                If bas562 = "1" Then
+                If bas562 = "1" AndAlso saved_ok Then
                     Call sms_send()
                 End If
                 Call ToolStripButton1_Click(sender, e)
@@ -221,7 +226,7 @@ Public Class Form127
                 If bba <= 0 Then
                 Else
                     updatee(bba)
-                    If bas562 = "1" Then
+                    If bas562 = "1" AndAlso saved_ok Then
                         Call sms_send()
                     End If
                 End If
@@ -239,7 +244,9 @@ Public Class Form127
     Public Sub sms_send()
         Try
             Dim browser1 As WebBrowser = New WebBrowser()
+            AddHandler browser1.DocumentCompleted, Sub(s As Object, a As WebBrowserDocumentCompletedEventArgs) CType(s, WebBrowser).Dispose()
             Dim browser2 As WebBrowser = New WebBrowser()
+            browser2.Dispose()
             Dim Hijrisdate1 As String
             Hijrisdate1 = Format(Now(), "yyyy/MM/dd")
             Dim m1, m2 As String
@@ -296,6 +303,7 @@ Public Class Form127
                     insert_record1_1(num1, "1", "ارسال", 0, txt_sms_l, miladi_date, "Send", Hijri_date, user_name, "", "", "", "", "", "", "", "", "", "", "", "")
                     insert_record1_1(acc_num1, "1", miladi_date, rbnumshow, TextBox3.Text, d25, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
                 Else
+                    browser1.Dispose()
                     If (close_lan = "1") Or (close_lan = "3") Then
                         MsgBox("عفوا لقد نفذ رصيد الرسائل الخاص بكم الرجاء الاتصال بقسم المبيعات لاعادة الشحن", 10, "تنبيه")
                     ElseIf close_lan = "2" Then
@@ -303,6 +311,7 @@ Public Class Form127
                     End If
                 End If
             Else
+                browser1.Dispose()
                 If (close_lan = "1") Or (close_lan = "3") Then
                     MsgBox("الرجاء التأكد من اسم المستخدم وكلمة السر في حال كنت تملك اشتراك في خدمة الرسائل او اتصل على المبيعات للحصول على الخدمة", 10, "تنبيه")
                 ElseIf close_lan = "2" Then
@@ -396,7 +405,9 @@ Public Class Form127
             ' character it cannot read, so an amount typed as "1,500" is stored as 1 and empty
             ' text as 0.
             insert_record003("drarador022", nnb, 0, TextBox8.Text.Trim, Val(TextBox2.Text.Trim), Label17.Text, chkk, TextBox1.Text.Trim, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox4.Text.Trim, ComboBox7.Text.Trim, dtt1, dtt3, TextBox4.Text.Trim, dtt2, ComboBox3.Text.Trim, ToolStripLabel4.Text, TextBox7.Text.Trim, ComboBox5.Text.Trim, ComboBox6.Text.Trim, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            MsgBox("تم حفظ السند بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            If saved_ok Then
+                MsgBox("تم حفظ السند بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3014")
         End Try
@@ -419,9 +430,11 @@ Public Class Form127
         For i1 = 0 To values.Length - 1
             ocmd23.Parameters.AddWithValue(names(i1), If(values(i1), ""))
         Next
+        saved_ok = False
         Try
             oCmd.Connection.Open()
             ocmd23.ExecuteNonQuery()
+            saved_ok = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3016")
         Finally
@@ -434,8 +447,20 @@ Public Class Form127
     ''' </summary>
     Public Sub updatee(ByVal t1 As String)
         Try
+            Dim old_adapter As New SqlClient.SqlDataAdapter("select * from drarador022 where taa01 = @num and taa21 = '1'", CSUD)
+            old_adapter.SelectCommand.Parameters.AddWithValue("@num", bba.ToString())
+            Dim old_set As New DataSet
+            old_adapter.Fill(old_set)
             delet_record4("drarador022", "taa01", bba, "taa21", "1")
             insert_record003("drarador022", bba, 0, TextBox8.Text.Trim, Val(TextBox2.Text.Trim), Label17.Text, chkk, TextBox1.Text.Trim, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox4.Text.Trim, ComboBox7.Text.Trim, dtt1, dtt3, TextBox4.Text.Trim, dtt2, ComboBox3.Text.Trim, ToolStripLabel4.Text, TextBox7.Text.Trim, ComboBox5.Text.Trim, ComboBox6.Text.Trim, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            If Not saved_ok Then
+                Dim old_builder As New SqlCommandBuilder(old_adapter)
+                For Each old_row As DataRow In old_set.Tables(0).Rows
+                    old_row.SetAdded()
+                Next
+                old_adapter.Update(old_set)
+                Exit Sub
+            End If
             MsgBox("تم تعديل السند بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3015")
@@ -659,13 +684,15 @@ Public Class Form127
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim are4 As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim old_logo As Image = PictureBox1.Image
             If are4 = 0 Then
                 Dim PhotoByte As Byte() = CType(data_set4.Tables(0).Rows(are4)("photo"), Byte())
                 Dim MS As New System.IO.MemoryStream(PhotoByte)
                 PictureBox1.Image = Image.FromStream(MS)
             Else
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If old_logo IsNot Nothing Then old_logo.Dispose()
             Dim MS1 As New System.IO.MemoryStream()
             PictureBox1.Image.Save(MS1, PictureBox1.Image.RawFormat)
             Dim PhotoByte1 As Byte() = MS1.GetBuffer()
@@ -675,9 +702,12 @@ Public Class Form127
             Dim StrSQL As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             cmd = New SqlCommand(StrSQL, conn)
             cmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = PhotoByte1
-            conn.Open()
-            cmd.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1207")
         End Try
@@ -881,8 +911,9 @@ Public Class Form127
         End If
     End Sub
     ''' <summary>
-    ''' Fills the tenant and unit fields from the drarador012 row whose taa01 is the number in the
-    ''' chosen row's first column and whose taa28 = xN. Both period dates take taa15. With nothing
+    ''' Fills the tenant and unit fields from the drarador012 row whose taa01 is the taa18 stored on
+    ''' the live voucher (taa21 = '1') numbered in the chosen row's first column and whose taa28 = xN.
+    ''' Both period dates take taa15. With nothing
     ''' selected, x1 stays Nothing, is sent as empty and matches nothing.
     ''' </summary>
     Private Sub ListView9_DoubleClick(sender As Object, e As EventArgs) Handles ListView9.DoubleClick
@@ -891,7 +922,7 @@ Public Class Form127
             x1 = Item1.SubItems(0).Text.Trim
         Next
         xN = "رأس"
-        strSQL15 = "select * from drarador012 where taa01 = @num and taa28 = @kind order by taa01"
+        strSQL15 = "select * from drarador012 where taa01 = (select top 1 taa18 from drarador022 where taa01 = @num and taa21 = '1') and taa28 = @kind order by taa01"
         data_adapter15 = New SqlClient.SqlDataAdapter(strSQL15, CSUD)
         data_adapter15.SelectCommand.Parameters.AddWithValue("@num", If(x1, ""))
         data_adapter15.SelectCommand.Parameters.AddWithValue("@kind", xN)
