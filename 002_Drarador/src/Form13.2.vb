@@ -372,9 +372,9 @@ Partial Public Class Form13
                         name_node1 = name_node.Nodes.Add(tttt)
                         name_node1.NodeFont = fty2
                         If ip2 = 0 Then
-                            name_node.ImageIndex = 0
+                            name_node1.ImageIndex = 0
                         ElseIf ip2 = 1 Then
-                            name_node.ImageIndex = 1
+                            name_node1.ImageIndex = 1
                         End If
 
                         name_node1.ForeColor = Color.ForestGreen
@@ -386,9 +386,9 @@ Partial Public Class Form13
                         name_node2 = name_node1.Nodes.Add(tttt)
                         name_node2.NodeFont = ftycash
                         If ip2 = 0 Then
-                            name_node.ImageIndex = 0
+                            name_node2.ImageIndex = 0
                         ElseIf ip2 = 1 Then
-                            name_node.ImageIndex = 1
+                            name_node2.ImageIndex = 1
                         End If
                         name_node2.ForeColor = Color.Indigo
                         ProgressBar1.Value = 40
@@ -400,9 +400,9 @@ Partial Public Class Form13
                         name_node3.NodeFont = fty3
                         name_node3.ForeColor = Color.Firebrick
                         If ip2 = 0 Then
-                            name_node.ImageIndex = 0
+                            name_node3.ImageIndex = 0
                         ElseIf ip2 = 1 Then
-                            name_node.ImageIndex = 1
+                            name_node3.ImageIndex = 1
                         End If
                         ProgressBar1.Value = 80
                         '---------------------------------------
@@ -413,9 +413,9 @@ Partial Public Class Form13
                         name_node4.NodeFont = fty3
                         name_node4.ForeColor = Color.Indigo
                         If ip2 = 0 Then
-                            name_node.ImageIndex = 0
+                            name_node4.ImageIndex = 0
                         ElseIf ip2 = 1 Then
-                            name_node.ImageIndex = 1
+                            name_node4.ImageIndex = 1
                         End If
                         ProgressBar1.Value = 60
                         '------------------
@@ -426,9 +426,9 @@ Partial Public Class Form13
                         name_node5.NodeFont = fty3
                         name_node5.ForeColor = Color.Indigo
                         If ip2 = 0 Then
-                            name_node.ImageIndex = 0
+                            name_node5.ImageIndex = 0
                         ElseIf ip2 = 1 Then
-                            name_node.ImageIndex = 1
+                            name_node5.ImageIndex = 1
                         End If
                         ProgressBar1.Value = 60
                         '------------------
@@ -439,9 +439,9 @@ Partial Public Class Form13
                         name_node6.NodeFont = fty3
                         name_node6.ForeColor = Color.Indigo
                         If ip2 = 0 Then
-                            name_node.ImageIndex = 0
+                            name_node6.ImageIndex = 0
                         ElseIf ip2 = 1 Then
-                            name_node.ImageIndex = 1
+                            name_node6.ImageIndex = 1
                         End If
                         ProgressBar1.Value = 60
                     End If
