@@ -458,7 +458,7 @@ okif1:
             TextBox16.Text = ""
             TextBox16.Select()
             TextBox16.Focus()
-        ElseIf Asc(e.KeyChar) = 27 Then
+        ElseIf Asc(e.KeyChar) = 13 Then
             ListBox2.Select()
             ListBox2.Focus()
         End If
@@ -547,8 +547,8 @@ okif1:
 
             If (MessageBox.Show("سيتم الغاء مركز الكلفة من جميع الحركات المرتبطة به", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> DialogResult.OK) Then Exit Sub
             ' The row is deleted before its references are cleared, and the tree is reloaded last.
-            ' A failure in any step ends the sequence silently in the Catch, leaving the earlier
-            ' steps applied.
+            ' A failure in any step ends the sequence in the Catch, which reports it, leaving the
+            ' earlier steps applied.
             Call delet_record10("mklfa", "mklfa2", select_k)
             ' Each call passes a table, its cost-centre column, the old name and an empty
             ' replacement. A table that stores centre names needs its own line here.
@@ -570,7 +570,7 @@ okif1:
             MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "تنبيه")
         Finally
             ' The cursor is restored on every path, including the early exits above.
             Me.Cursor = Cursors.Default
@@ -609,6 +609,7 @@ okif1:
             myCMd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2907")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
