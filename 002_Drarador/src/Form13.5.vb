@@ -54,6 +54,7 @@ Partial Public Class Form13
             CheckBox2.Checked = False
             ddn = "n"
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
 
     End Sub
