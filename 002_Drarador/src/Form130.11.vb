@@ -307,9 +307,8 @@ Partial Public Class Form130
                 DataGridView1.Focus()
                 DataGridView1.CurrentCell = DataGridView1.Rows(mow_data1_row).Cells("Column12")
             ElseIf names > 0 Then
-                ' This test picks one of two bulk paths. When the current row minus lap1 equals
-                ' cr11, items are placed by list position. Otherwise only checked items are
-                ' placed.
+                ' This test picks one of two bulk paths, taken when the current row minus lap1
+                ' equals cr11 or not. Both place only the checked items.
                 If mow_data1_row - lap1 = cr11 Then
                     For p = 0 To ListView1.Items.Count - 1
                         ' While halh is 0, only a checked item enters here, and it goes to the
@@ -393,13 +392,14 @@ Partial Public Class Form130
                                 ' code matched zero or several rows, the next checked item is also
                                 ' written to the current row.
                                 halh = 1
-                            Else
+                            End If
+                        ElseIf ListView1.Items(p).Checked = True Then
 
-                                ' This Else takes every item that is unchecked or comes after the
-                                ' first checked one. Each such item advances the pointer one row
-                                ' and is looked up by its own code. Example: with items 0 to 2,
-                                ' where 0 and 2 are checked and the pointer is at r, item 0 goes
-                                ' to r, item 1 to r+1 and item 2 to r+2.
+                                ' This branch takes every checked item after the first one
+                                ' written. Each such item advances the pointer one row and is
+                                ' looked up by its own code. Example: with items 0 to 2, where 0
+                                ' and 2 are checked and the pointer is at r, item 0 goes to r and
+                                ' item 2 to r+1.
                                 mow_data1_row = mow_data1_row + 1
 
                                 item_name = ListView1.Items(p).SubItems(1).Text.Trim
@@ -477,7 +477,6 @@ Partial Public Class Form130
 
 
                                 End If
-                            End If
                         End If
                     Next
                     ' Column12 is focused on the last row written, before the pointer is moved
