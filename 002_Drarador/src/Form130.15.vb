@@ -24,6 +24,13 @@ Partial Public Class Form130
             '*******************************************************
             Call lap_datagridveiw1()
 
+            ' The total, and the rate of a foreign-currency sale, are converted here so that a value
+            ' that cannot be converted ends the save before any row is written.
+            Dim chk_total As Decimal = TextBox17.Text.Trim
+            If bas42 <> ComboBox3.Text Then
+                Dim chk_rate As Double = CDbl(TextBox1.Text.Trim)
+            End If
+
             Call get_number("drarador36")
 
             ' new_number is shown on the toolbar before any row uses it, and every row below is
@@ -207,8 +214,8 @@ Partial Public Class Form130
 
                         cost_w1 = DataGridView1.Rows(i).Cells("Column10").Value
                     Else
-                        ' TextBox1.Text is converted implicitly here, unlike Val elsewhere, so a
-                        ' non-numeric value throws and ends the save at this line.
+                        ' TextBox1.Text is converted implicitly here, unlike Val elsewhere; a
+                        ' non-numeric value is caught before the first row is written.
                         cu11 = DataGridView1.Rows(i).Cells("Column10").Value * TextBox1.Text.Trim
 
                         cost_w1 = DataGridView1.Rows(i).Cells("Column10").Value
