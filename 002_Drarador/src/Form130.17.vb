@@ -525,7 +525,7 @@ Partial Public Class Form130
             data_adapter20.Fill(data_set20)
             kk20 = data_set20.Tables(0).Rows.Count - 1
             If kk20 < 0 Then
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -540,7 +540,7 @@ Partial Public Class Form130
                     sss = "00" & xd
                 ElseIf xd <= 99 Then
                     sss = "0" & xd
-                ElseIf xd <= 999 Then
+                Else
                     sss = xd
                 End If
                 Dim rrSql As String = rr.Replace("'", "''")
