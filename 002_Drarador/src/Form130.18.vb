@@ -33,6 +33,7 @@ Partial Public Class Form130
                 ' Every line row carries the same header fields, because insert_record141 below
                 ' repeats them per line, so the last row is enough to read the accounts.
                 data_row89 = data_set89.Tables(0).Rows(kk89)
+                check_do = data_row89("taa07")
                 ' Only card invoices keep the card account in taa51 and the commission account in
                 ' taa52, so only they get those ledgers cleared.
                 If data_row89("taa50") = "i23" Then
