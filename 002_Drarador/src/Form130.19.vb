@@ -160,9 +160,8 @@ Partial Public Class Form130
                     ' ajmal is the plain height × width product, before any minimums are applied.
                     ajmal = ((Val(DataGridView1.Rows(iii).Cells("Column13").Value) * Val(DataGridView1.Rows(iii).Cells("Column12").Value)))
 
-                    ' get_price only updates d_price and the minimum width, height and area when
-                    ' exactly one price row matches. Otherwise this row is priced with whatever
-                    ' values the previous row left behind.
+                    ' get_price only reads d_price and the minimum width, height and area when
+                    ' exactly one price row matches. Otherwise they are set to 0 for this row.
                     get_price(DataGridView1.Rows(iii).Cells("Column1").Value, ComboBox5.Text, ComboBox6.Text)
 
                     ' A price already in Column7 is kept. Only a zero or negative price is
@@ -280,6 +279,12 @@ Partial Public Class Form130
                 hd_adna_w = Val(data_row12("taa11"))
                 hd_adna_h = Val(data_row12("taa14"))
                 hd_adna_m = Val(data_row12("taa15"))
+            Else
+                d_price = 0
+                Lowest_price = 0
+                hd_adna_w = 0
+                hd_adna_h = 0
+                hd_adna_m = 0
             End If
             ' Non-zero prices are rounded using the countn format.
             If Not d_price = 0 Then
@@ -382,6 +387,8 @@ Partial Public Class Form130
                 If da34 >= 0 Then
                     data_row34 = data_set34.Tables(0).Rows(da34)
                     pmony2 = data_row34("lsel")
+                Else
+                    pmony2 = "0"
                 End If
                 If pmony2 = "" Then
                     pmony2 = "0"
