@@ -51,7 +51,7 @@ Partial Public Class Form130
                 depk = 1
 
             Else
-                If ComboBox1.Text = "نقدي" And TextBox2.Text.Trim <> "" Then
+                If ComboBox1.Text = "نقدي" And TextBox2.Text.Trim <> "" Or ComboBox1.Text = "Cash" And TextBox2.Text.Trim <> "" Then
 
                     MsgBox("عذراً لايمكن حفظ فاتورة على دفعتين لزبون معلوم ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
@@ -384,6 +384,7 @@ Partial Public Class Form130
     Private Sub TextBox5_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox5.TextChanged
         Try
             lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For r As Integer = 0 To cr11
                 ' This overwrites the public i_kode and i_name, so a search changes the item used
                 ' by jard_list and ToolStripMenuItem20.
@@ -436,7 +437,7 @@ Partial Public Class Form130
                 ' beginning.
                 If r = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
 
