@@ -111,10 +111,13 @@ Partial Public Class Form130
                 dell5 = Modify_table(dell5)
                 dell5 = Modify_table(dell5)
 
+            Else
+                MsgBox("لم يتم العثور على هذه الفاتورة", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                Exit Sub
             End If
 
-            ' These deletes run whether or not an invoice row was found; with no match, kk89 is -1
-            ' and the table-name variables are never read from the row.
+            ' These deletes run only when an invoice row was found; with no match, kk89 is -1
+            ' and the handler leaves above.
             delet_record89(dell4, "bnumber", now_number_bill, "acunt7", "i21", "acunt11", ComboBox5.Text)
             delet_record89(dell4, "bnumber", now_number_bill, "acunt7", "i22", "acunt11", ComboBox5.Text)
             delet_record89(dell4, "bnumber", now_number_bill, "acunt7", "i23", "acunt11", ComboBox5.Text)
@@ -300,6 +303,7 @@ Partial Public Class Form130
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim idd, zzw, zzk As String
+        idd = CType(sender, ToolStripItem).Text
         Dim lo As Decimal
         ron = DataGridView1.CurrentRow.Index.ToString
         For j = 0 To idd.Length
