@@ -104,6 +104,7 @@ Partial Public Class Form130
             Dim wo As Integer = data_set4.Tables(0).Rows.Count - 1
             ' The stored photo is used only when exactly one row matches; zero or several matches
             ' fall back to wph.jpg under pp1.
+            Dim oldImg As System.Drawing.Image = PictureBox1.Image
             If wo = 0 Then
                 Dim byte1() As Byte = data_set4.Tables(0).Rows(wo)("photo")
                 Dim memps = New MemoryStream(byte1)
@@ -111,16 +112,17 @@ Partial Public Class Form130
                 ' as long as the image is in use.
                 PictureBox1.Image = System.Drawing.Image.FromStream(memps)
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
             Dim MS As New MemoryStream
             ' RawFormat keeps the encoding the image was loaded with, so a JPEG is written back as
             ' JPEG.
             PictureBox1.Image.Save(MS, PictureBox1.Image.RawFormat)
-            Dim picByte As Byte() = MS.GetBuffer
+            Dim picByte As Byte() = MS.ToArray
             MS.Close()
-            Dim cnss As New SqlConnection(CSUD)
+            Using cnss As New SqlConnection(CSUD)
             Dim cmds As New SqlCommand
             Dim sqlq2 As String
             sqlq2 = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -129,6 +131,7 @@ Partial Public Class Form130
             cnss.Open()
             cm1.ExecuteNonQuery()
             cnss.Close()
+            End Using
 
 
         Catch ex As Exception
