@@ -3,6 +3,8 @@ Imports JbsaPrintDataGridView
 Partial Public Class Form130
     Inherits System.Windows.Forms.Form
 
+    Private listEscapeClosing As Boolean = False
+
 #Region "وهمي"
 
 #End Region
@@ -120,6 +122,8 @@ Partial Public Class Form130
                         ComboBox1.Enabled = False
                     End If
                 End If
+            Else
+                Exit Sub
             End If
 
             ' In this format, "/" is replaced by the current culture's date separator, so the
@@ -160,13 +164,18 @@ Partial Public Class Form130
             ListBox2_DoubleClick(sender, e)
         End If
         If e.KeyChar = Chr(27) Then
+            listEscapeClosing = True
             ListBox2.Visible = False
             TextBox2.Focus()
+            listEscapeClosing = False
             TextBox2.SelectAll()
         End If
     End Sub
 
     Private Sub ListBox2_Leave(sender As Object, e As EventArgs) Handles ListBox2.Leave
+        If listEscapeClosing Then
+            Exit Sub
+        End If
         Try
             ' With a single suggestion, it is taken even if nothing was selected. Otherwise the
             ' selected item is used.
@@ -177,6 +186,7 @@ Partial Public Class Form130
                 ado = 1
                 TextBox2.Text = ListBox2.SelectedItem
             End If
+            ado = 0
             query22 = "select * from treetable where acom = @acom "
             data_adapter22 = New SqlDataAdapter(query22, CSUD)
             data_adapter22.SelectCommand.Parameters.AddWithValue("@acom", TextBox2.Text.Trim)
@@ -197,6 +207,9 @@ Partial Public Class Form130
                         ComboBox1.Enabled = False
                     End If
                 End If
+            Else
+                ListBox2.Visible = False
+                Exit Sub
             End If
 
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
