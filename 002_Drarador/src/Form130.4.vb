@@ -182,8 +182,9 @@ Partial Public Class Form130
     End Sub
 
     ''' <summary>
-    ''' Loads the sub-lines for the selected row of DataGridView1 into DataGridView2. Any failure,
-    ''' such as having no current row, is ignored silently.
+    ''' Loads the sub-lines for the selected row of DataGridView1 into DataGridView2. A database
+    ''' failure is shown in a message box; any other failure, such as having no current row, is
+    ''' ignored silently.
     ''' </summary>
     Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged
         Try
@@ -271,6 +272,8 @@ Partial Public Class Form130
             coloring_rows_DataGridView(Me.DataGridView2)
             AutoNumberDataGridRows(Me.DataGridView2)
 
+        Catch ex As SqlException
+            MsgBox(ex.Message, vbExclamation)
         Catch ex As Exception
 
         End Try
@@ -278,7 +281,7 @@ Partial Public Class Form130
 
     ''' <summary>
     ''' These are the same steps as SelectionChanged, driven by CurrentRow rather than e.RowIndex;
-    ''' keep the two handlers in step. Errors are ignored silently here as well.
+    ''' keep the two handlers in step. Errors are handled the same way here as well.
     ''' </summary>
     Private Sub DataGridView1_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.RowLeave
         Try
@@ -351,6 +354,8 @@ Partial Public Class Form130
             coloring_rows_DataGridView(Me.DataGridView2)
             AutoNumberDataGridRows(Me.DataGridView2)
 
+        Catch ex As SqlException
+            MsgBox(ex.Message, vbExclamation)
         Catch ex As Exception
 
         End Try
