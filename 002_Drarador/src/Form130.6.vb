@@ -751,7 +751,7 @@ Partial Public Class Form130
                             Exit Sub
                         End If
                     End If
-                ElseIf C_col2 > 1 And DataGridView1.Rows(mow_data1_row).Cells("Column1").Value = "" Or C_col2 > 1 And DataGridView1.Rows(mow_data1_row).Cells("Column2").Value = "" Then
+                ElseIf C_col2 > 1 And DataGridView1.Rows(ron).Cells("Column1").Value = "" Or C_col2 > 1 And DataGridView1.Rows(ron).Cells("Column2").Value = "" Then
                     mow_data1_row = ron
                     DataGridView1.Select()
                     DataGridView1.Focus()
@@ -778,6 +778,10 @@ Partial Public Class Form130
                     If CDec(Val(DataGridView1.Rows(ron).Cells("Column12").Value)) > 2.4 Then
                         MsgBox("لا يمكن ادخال عرض ستارة خشبية أكبر من 2.4", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         DataGridView1.Rows(ron).Cells("Column12").Value = 2.4
+                        If 2.4 < hd_adna_w Then wth1 = hd_adna_w Else wth1 = 2.4
+                        If Val(DataGridView1.Rows(ron).Cells("Column13").Value) < hd_adna_h Then hth1 = hd_adna_h Else hth1 = Val(DataGridView1.Rows(ron).Cells("Column13").Value)
+                        DataGridView1.Rows(ron).Cells("Column3").Value = CDbl(Format(CDec(wth1 * hth1 * Val(DataGridView1.Rows(ron).Cells("Column21").Value)), "n3"))
+                        recalc_total_130(ron)
                     End If
                 End If
             End If
@@ -786,6 +790,7 @@ Partial Public Class Form130
             ' produced by the back-calculation in column 9 is raised back to Lowest_price.
             If DataGridView1.Rows(uu).Cells("Column7").Value < Lowest_price Then
                 DataGridView1.Rows(uu).Cells("Column7").Value = CDbl(Lowest_price.ToString("n0"))
+                recalc_total_130(uu)
             End If
 ' All successful lookups jump here, so refdata runs after every completed line edit, but not after
 ' opening the search panel.
@@ -810,6 +815,14 @@ L1:
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2126")
 
         End Try
+    End Sub
+
+    Private Sub recalc_total_130(r As Integer)
+        If Val(DataGridView1.Rows(r).Cells("Column3").Value) = 0 Then
+            DataGridView1.Rows(r).Cells("Column10").Value = Format(Val(DataGridView1.Rows(r).Cells("Column7").Value) * Val(DataGridView1.Rows(r).Cells("Column21").Value), "n0")
+        Else
+            DataGridView1.Rows(r).Cells("Column10").Value = Format(Val(DataGridView1.Rows(r).Cells("Column7").Value) * Val(DataGridView1.Rows(r).Cells("Column3").Value), "n0")
+        End If
     End Sub
 
 End Class
