@@ -73,6 +73,7 @@ Partial Public Class Form130
             Dim a59 As Decimal
             Dim a60 As Decimal
             Dim a61 As Decimal
+            Dim a62 As Decimal
 
             Dim tae1 As Decimal
             Dim tae2 As Decimal
@@ -90,6 +91,7 @@ Partial Public Class Form130
             Dim tae14 As Decimal
             Dim tae15 As Decimal
             Dim tae16 As Decimal
+            Dim tae17 As Decimal
 
             ' If several rows match, the last one is used. Val gives 0 for text that does not
             ' start with a number, and a zero quantity is never converted below.
@@ -117,6 +119,7 @@ Partial Public Class Form130
                 a54 = Val(data_row34("trem53"))
                 a55 = Val(data_row34("trem54"))
                 a56 = Val(data_row34("trem55"))
+                a62 = Val(data_row34("trem71"))
 
             Else
                 tae1 = 0
@@ -280,9 +283,15 @@ Partial Public Class Form130
                 tae16 = CDbl(Format(tae16, countn))
             End If
 
+            If (a62 > 0) Then
+                tae17 = (a62 / (1 / taha199))
+                tae17 = CDbl(Format(tae17, countn))
+            End If
+
             ' Stores are matched to quantity columns only by their position in snumber order. The
-            ' first store uses trem41, the second trem42, and so on. Changing the store numbering
-            ' changes which column each store shows, and stores after the sixteenth get no line.
+            ' first store uses trem41, the second trem42, and so on to trem55; the sixteenth uses
+            ' trem71. Changing the store numbering changes which column each store shows, and
+            ' stores after the sixteenth get no line.
             strSQL34 = "select * from stores1 order by snumber asc"
             data_adapter34 = New SqlClient.SqlDataAdapter(strSQL34, CSUD)
             data_set34 = New DataSet
@@ -338,53 +347,53 @@ Partial Public Class Form130
                         item.SubItems.Add(tae8 & "م2")
                     End If
                 ElseIf i = 7 Then
-                    If (tae8 <> 0) Then
-                        item = ListView5.Items.Add(tae157)
-                        item.SubItems.Add(tae8 & "م2")
-                    End If
-                ElseIf i = 8 Then
                     If (tae9 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae9 & "م2")
                     End If
-                ElseIf i = 9 Then
+                ElseIf i = 8 Then
                     If (tae10 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae10 & "م2")
                     End If
-
-                ElseIf i = 10 Then
+                ElseIf i = 9 Then
                     If (tae11 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae11 & "م2")
                     End If
 
-                ElseIf i = 11 Then
+                ElseIf i = 10 Then
                     If (tae12 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae12 & "م2")
                     End If
 
-                ElseIf i = 12 Then
+                ElseIf i = 11 Then
                     If (tae13 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae13 & "م2")
                     End If
-                ElseIf i = 13 Then
+
+                ElseIf i = 12 Then
                     If (tae14 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae14 & "م2")
                     End If
-
-                ElseIf i = 14 Then
+                ElseIf i = 13 Then
                     If (tae15 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae15 & "م2")
                     End If
-                ElseIf i = 15 Then
+
+                ElseIf i = 14 Then
                     If (tae16 <> 0) Then
                         item = ListView5.Items.Add(tae157)
                         item.SubItems.Add(tae16 & "م2")
+                    End If
+                ElseIf i = 15 Then
+                    If (tae17 <> 0) Then
+                        item = ListView5.Items.Add(tae157)
+                        item.SubItems.Add(tae17 & "م2")
                     End If
 
                 End If
