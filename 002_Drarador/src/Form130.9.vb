@@ -51,7 +51,7 @@ Partial Public Class Form130
             data_row1 = data_set1.Tables(0).Rows(kk1)
 
             ' Quantity row for the item's taa05 key. If several rows match, the last one is used.
-            ' With no row, s20 to s35 stay 0, so every quantity below stays 0.
+            ' With no row, s20 to s36 stay 0, so every quantity below stays 0.
             strSQL34 = "select * from treetable1 where mcom = @mcom "
             data_adapter34 = New SqlClient.SqlDataAdapter(strSQL34, CSUD)
             data_adapter34.SelectCommand.Parameters.AddWithValue("@mcom", data_row1.Item("taa05").ToString())
@@ -74,6 +74,7 @@ Partial Public Class Form130
             Dim s33 As Decimal
             Dim s34 As Decimal
             Dim s35 As Decimal
+            Dim s36 As Decimal
             Dim ss34 As Decimal
             Dim ss35 As Decimal
             Dim ss36 As Decimal
@@ -90,6 +91,7 @@ Partial Public Class Form130
             Dim ss47 As Decimal
             Dim ss48 As Decimal
             Dim ss51 As Decimal
+            Dim ss52 As Decimal
             If kk34 >= 0 Then
                 data_row34 = data_set34.Tables(0).Rows(kk34)
                 s20 = Val(data_row34.Item("trem34"))
@@ -108,6 +110,7 @@ Partial Public Class Form130
                 s33 = Val(data_row34.Item("trem53"))
                 s34 = Val(data_row34.Item("trem54"))
                 s35 = Val(data_row34.Item("trem55"))
+                s36 = Val(data_row34.Item("trem71"))
             Else
                 ss34 = 0
                 ss35 = 0
@@ -252,6 +255,10 @@ Partial Public Class Form130
                 ss51 = s35 / (1 / jjkcddq)
                 ss51 = CDbl(Format(ss51, countn))
             End If
+            If s36 > 0 Then
+                ss52 = s36 / (1 / jjkcddq)
+                ss52 = CDbl(Format(ss52, countn))
+            End If
 
             ' Warehouses are read in snumber order. Position u in this order selects which trem
             ' column's quantity is shown, so reordering or renumbering warehouses moves quantities
@@ -307,49 +314,49 @@ Partial Public Class Form130
                         item.SubItems.Add(ss41 & "م2")
                     End If
                 ElseIf u = 7 Then
-                    If ss41 <> 0 Then
-                        item = ListView5.Items.Add(y01)
-                        item.SubItems.Add(ss41 & "م2")
-                    End If
-                ElseIf u = 8 Then
                     If ss42 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss42 & "م2")
                     End If
-                ElseIf u = 9 Then
+                ElseIf u = 8 Then
                     If ss43 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss43 & "م2")
                     End If
-                ElseIf u = 10 Then
+                ElseIf u = 9 Then
                     If ss44 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss44 & "م2")
                     End If
-                ElseIf u = 11 Then
+                ElseIf u = 10 Then
                     If ss45 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss45 & "م2")
                     End If
-                ElseIf u = 12 Then
+                ElseIf u = 11 Then
                     If ss46 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss46 & "م2")
                     End If
-                ElseIf u = 13 Then
+                ElseIf u = 12 Then
                     If ss47 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss47 & "م2")
                     End If
-                ElseIf u = 14 Then
+                ElseIf u = 13 Then
                     If ss48 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss48 & "م2")
                     End If
-                ElseIf u = 15 Then
+                ElseIf u = 14 Then
                     If ss51 <> 0 Then
                         item = ListView5.Items.Add(y01)
                         item.SubItems.Add(ss51 & "م2")
+                    End If
+                ElseIf u = 15 Then
+                    If ss52 <> 0 Then
+                        item = ListView5.Items.Add(y01)
+                        item.SubItems.Add(ss52 & "م2")
                     End If
                 End If
             Next
