@@ -68,9 +68,8 @@ Public Class Form131
         Dim klk As String
         Dim lvt As ListViewItem
         Try
-            ' This event also fires when the selection is cleared. The loop then does not run, yet
-            ' ne_n still becomes "o", so Save renames the previously selected branch with whatever
-            ' text is now in the boxes.
+            ' This event also fires when the selection is cleared. The loop then does not run, and
+            ' ne_n returns to "n", so Save adds whatever text is now in the boxes as a new branch.
             For Each lvt In ListView1.SelectedItems
                 ' Column 0 is a display counter, not the serial, so the row is looked up again by
                 ' its Arabic name.
@@ -92,9 +91,9 @@ Public Class Form131
                 TextBox1.Text = data_row17("taa01")
                 o_br_ar = data_row17("taa01")
                 TextBox2.Text = data_row17("taa02")
-                o_br_er = data_row17("taa01")
+                o_br_er = data_row17("taa02")
             Next
-            ne_n = ("o")
+            ne_n = If(ListView1.SelectedItems.Count > 0, "o", "n")
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, ("DorroRio - A3081"))
         End Try
@@ -243,7 +242,7 @@ Public Class Form131
                     rs_re = Me.TextBox1.Text.Trim
                     bes = Me.TextBox2.Text.Trim
                     ' Settings blocks follow one pattern. Rows in tab_na whose desc_a column holds
-                    ' the old Arabic name are found, then that column is overwritten row by row
+                    ' the old name are found, then that column is overwritten row by row
                     ' with either the new Arabic name (rs_re) or the new foreign name (bes).
                     strSQL3 = "select * from " & tab_na & " where " & desc_a & " = @v "
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
@@ -257,7 +256,7 @@ Public Class Form131
                     Next
                     tab_na = "basics"
                     desc_a = "rsbar"
-                    rs_ar = o_br_ar
+                    rs_ar = o_br_er
                     rs_re = Me.TextBox1.Text.Trim
                     bes = Me.TextBox2.Text.Trim
                     strSQL3 = "select * from " & tab_na & " where " & desc_a & " = @v "
@@ -269,8 +268,7 @@ Public Class Form131
                     For k3 = 0 To kk3
                         data_row3 = data_set3.Tables(0).Rows(k3)
                         ' rsbar takes the foreign name, as do bas250, bas564 and bas682. These
-                        ' columns are still matched on the old Arabic name, so a row holding the
-                        ' old foreign name is left as it is.
+                        ' columns are matched on the old foreign name.
                         Call update_record11(tab_na, desc_a, bes, "serial", data_row3("serial"))
                     Next
                     tab_na = "basics"
@@ -290,7 +288,7 @@ Public Class Form131
                     Next
                     tab_na = "basics"
                     desc_a = "bas250"
-                    rs_ar = o_br_ar
+                    rs_ar = o_br_er
                     rs_re = Me.TextBox1.Text.Trim
                     bes = Me.TextBox2.Text.Trim
                     strSQL3 = "select * from " & tab_na & " where " & desc_a & " = @v "
@@ -380,7 +378,7 @@ Public Class Form131
                     Next
                     tab_na = "basics1"
                     desc_a = "bas564"
-                    rs_ar = o_br_ar
+                    rs_ar = o_br_er
                     rs_re = Me.TextBox1.Text.Trim
                     bes = Me.TextBox2.Text.Trim
                     strSQL3 = "select * from " & tab_na & " where " & desc_a & " = @v "
@@ -500,7 +498,7 @@ Public Class Form131
                     Next
                     tab_na = "basics2"
                     desc_a = "bas682"
-                    rs_ar = o_br_ar
+                    rs_ar = o_br_er
                     rs_re = Me.TextBox1.Text.Trim
                     bes = Me.TextBox2.Text.Trim
                     strSQL3 = "select * from " & tab_na & " where " & desc_a & " = @v "
@@ -537,6 +535,8 @@ Public Class Form131
             Call lod_view()
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, ("DorroRio - A3122"))
+        Finally
+            Cursor = Cursors.Default
         End Try
     End Sub
     ''' <summary>
@@ -716,7 +716,7 @@ Public Class Form131
     End Sub
     ''' <summary>
     ''' Old Arabic name of the selected branch, captured when the row is selected. The rename code
-    ''' matches every dependent record on this value after drarador026 already holds the new name, so
+    ''' matches dependent records on this value after drarador026 already holds the new name, so
     ''' it must not change between selecting and saving.
     ''' </summary>
     Dim o_br_ar As String
