@@ -308,10 +308,9 @@ Partial Public Class Form132
                 ' This test runs after the underscore test. An underscore in the last position
                 ' therefore still takes the first branch.
                 If i = lastIndex Then
-                    ' With no underscore in the name, the last four characters are dropped, which
-                    ' removes a dot and a three-letter extension. For example, "AB12.pdf" has
-                    ' lastIndex 7, so Substring(0, 4) gives "AB12".
-                    prefix = fileName.Substring(0, lastIndex - 3)
+                    ' With no underscore in the name, the extension and its dot are dropped. For
+                    ' example, "AB12.pdf" gives "AB12".
+                    prefix = IO.Path.GetFileNameWithoutExtension(fileName)
                 End If
             Next
             TextBoxX1.Text = prefix
