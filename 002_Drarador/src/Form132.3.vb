@@ -9,7 +9,7 @@ Partial Public Class Form132
 
     ''' <summary>
     ''' Only the NT platform is mapped. A major or minor version not listed leaves Version unset,
-    ''' and Nothing is returned. Every 6.x is reported as "Windows 7", and without a compatibility
+    ''' and Nothing is returned. 6.0 to 6.3 are named Vista, 7, 8 and 8.1, and without a compatibility
     ''' manifest Windows 8.1 and later also report 6.x.
     ''' </summary>
     Public Function GetVersion() As String
@@ -33,7 +33,16 @@ Partial Public Class Form132
                                 Version = "Windows Server 2003"
                         End Select
                     Case 6
-                        Version = "Windows 7"
+                        Select Case os_Info.Version.Minor
+                            Case 0
+                                Version = "Windows Vista"
+                            Case 1
+                                Version = "Windows 7"
+                            Case 2
+                                Version = "Windows 8"
+                            Case 3
+                                Version = "Windows 8.1"
+                        End Select
                 End Select
             Case Else
                 Version = "Unknown"
@@ -128,10 +137,12 @@ Partial Public Class Form132
                     SaveSetting("Drarador2004", "Karim_Nader", "flat1", flat1)
                 End If
                 '// this block of code will create the key if it does not exist
-                My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
+                Using createdKey As RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
+                End Using
 
                 '// open the registry key for writing
-                My.Computer.Registry.CurrentUser.OpenSubKey(SettingsKey, True)
+                Using openedKey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey(SettingsKey, True)
+                End Using
                 ' lviw is 1 only while the check boxes are set from the saved language.
                 lviw = 1
                 If close_lan = CDbl("1") Then
@@ -329,7 +340,7 @@ Partial Public Class Form132
                     CreateDatabase(CSMD, "qui", True)
                     CSQD = "Data Source=" & server_name & ";Integrated Security=SSPI;Initial Catalog=" & "qui" & ";;connect timeout = 50"
                     oCmd_CSQD = New SqlCommand
-                    oCmd_CSQD.Connection = New SqlConnection(CSDD)
+                    oCmd_CSQD.Connection = New SqlConnection(CSQD)
                     oCmd_CSQD.CommandTimeout = 1000
                     oCmd_CSQD.Connection.Open()
                     insert_table11("tfirst")
@@ -377,7 +388,7 @@ Partial Public Class Form132
                 Else
                     CSQD = "Data Source=" & server_name & ";Integrated Security=SSPI;Initial Catalog=" & "qui" & ";;connect timeout = 50"
                     oCmd_CSQD = New SqlCommand
-                    oCmd_CSQD.Connection = New SqlConnection(CSDD)
+                    oCmd_CSQD.Connection = New SqlConnection(CSQD)
                     oCmd_CSQD.CommandTimeout = 1000
                     oCmd_CSQD.Connection.Open()
                 End If
