@@ -375,6 +375,7 @@ Partial Public Class Form132
     End Sub
 
     Private Sub DataGridView2_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles DataGridView2.MouseUp
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Dim mo As Integer
         mo = DataGridView2.CurrentRow.Index.ToString()
         Dim top1 As Integer
