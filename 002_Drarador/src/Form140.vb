@@ -280,7 +280,7 @@ Public Class Form140
             TextBox16.Focus()
             Exit Sub
         End If
-        If e.KeyChar = Chr(27) Then
+        If e.KeyChar = Chr(13) Then
             ListBox2.Select()
             ListBox2.Focus()
         End If
