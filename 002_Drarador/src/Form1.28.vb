@@ -331,6 +331,7 @@ Partial Public Class Form1
             oCmd88.ExecuteNonQuery()
         Catch ex2 As Exception
             MsgBox(ex2.Message, MsgBoxStyle.Exclamation, "DorroRio - A1028")
+            Throw
         Finally
             oCmd_del.Connection.Close()
         End Try
