@@ -47,6 +47,27 @@ Public Class SweepAccountsVouchersTests
         End Try
     End Sub
 
+    ' Directories > branches (Form131): a branch chosen in the list, the choice cleared, and another branch typed and
+    ' saved: it is added, and the branch chosen before keeps its name (the save renamed it).
+    <Fact>
+    Public Sub ABranchTypedAfterTheChoiceIsClearedIsAdded()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim b = CType(Opened("Form131", Sub() ProgramFixture.ClickMenu(f, "ButtonItem20")), Form131)
+                        b.TextBox1.Text = "S7 دمشق" : b.TextBox2.Text = "S7 Damascus"
+                        b.ToolStripButton2.PerformClick()
+                        Dim item = b.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = "S7 دمشق")
+                        item.Selected = True
+                        Application.DoEvents()
+                        item.Selected = False
+                        Application.DoEvents()
+                        b.TextBox1.Text = "S7 حلب" : b.TextBox2.Text = "S7 Aleppo"
+                        b.ToolStripButton2.PerformClick()
+                        Assert.Single(Rows("select * from drarador026 where taa01 = N'S7 دمشق'"))
+                        Assert.Single(Rows("select * from drarador026 where taa01 = N'S7 حلب'"))
+                    End Sub)
+    End Sub
+
     ' Saves a journal voucher (Form120) of 40 between the S2 accounts (made in the chart of accounts, Form113).
     Private Shared Sub SaveVoucher(f As Form, boxes As MessageBoxes, note As String)
         For Each a In {"7321:S2 صندوق", "7322:S2 رأس المال"}
