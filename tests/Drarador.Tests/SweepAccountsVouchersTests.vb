@@ -68,6 +68,39 @@ Public Class SweepAccountsVouchersTests
                     End Sub)
     End Sub
 
+    ' Directories > branches (Form131): a branch renamed in both languages while the user's settings hold its foreign
+    ' name (basics rsbar, as the upgrade step tahdith137 stores it): rsbar takes the new foreign name.
+    <Fact>
+    Public Sub ARenamedBranchRenamesItsForeignNameInTheSettings()
+        Dim f = program.MainForm()
+        Dim was = CStr(Rows("select * from basics where uname = '" & user_name & "'")(0)("rsbar") & "")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim b = CType(Opened("Form131", Sub() ProgramFixture.ClickMenu(f, "ButtonItem20")), Form131)
+                            b.TextBox1.Text = "S7 حمص" : b.TextBox2.Text = "S7 Homs"
+                            b.ToolStripButton2.PerformClick()
+                            SetRsbar("S7 Homs")
+                            b.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = "S7 حمص").Selected = True
+                            Application.DoEvents()
+                            b.TextBox1.Text = "S7 حماة" : b.TextBox2.Text = "S7 Hama"
+                            b.ToolStripButton2.PerformClick()
+                            Assert.Equal("S7 Hama", CStr(Rows("select * from basics where uname = '" & user_name & "'")(0)("rsbar")))
+                        End Sub)
+        Finally
+            SetRsbar(was)
+        End Try
+    End Sub
+
+    Private Shared Sub SetRsbar(value As String)
+        Using c As New SqlConnection(CSUD)
+            c.Open()
+            Dim cmd As New SqlCommand("update basics set rsbar = @p0 where uname = @p1", c)
+            cmd.Parameters.AddWithValue("@p0", value)
+            cmd.Parameters.AddWithValue("@p1", user_name)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
     ' Saves a journal voucher (Form120) of 40 between the S2 accounts (made in the chart of accounts, Form113).
     Private Shared Sub SaveVoucher(f As Form, boxes As MessageBoxes, note As String)
         For Each a In {"7321:S2 صندوق", "7322:S2 رأس المال"}
