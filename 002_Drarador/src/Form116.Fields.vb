@@ -5,7 +5,7 @@ Partial Public Class Form116
     Dim tas1 As String
     Dim tas2 As String
     Dim tas3 As String
-    Dim mtgg As String
+    Dim mtgg As String = -1
     Dim sww1 As String
     Dim r1_uoo1 As String
     Dim camount As Decimal
