@@ -309,7 +309,6 @@ Partial Public Class Form176
                             data_set11.Reset()
                         End If
                     Next
-                    If l11 = -1 Then l11 = 0
                     Label31.Text = l11 + 1
 
                 End If
