@@ -253,7 +253,6 @@ Partial Public Class Form241
                             data_set11.Reset()
                         End If
                     Next
-                    If j = -1 Then j = 0
                     Label35.Text = j + 1
                 End If
             End If
