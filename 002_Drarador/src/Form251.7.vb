@@ -279,7 +279,6 @@ Partial Public Class Form251
                             Next
                         End If
                     Next
-                    If i_0 = -1 Then i_0 = 0
                     Label31.Text = i_0 + 1
                 End If
                 ' Each bas setting shows its column only when it is exactly "1"; any other value
