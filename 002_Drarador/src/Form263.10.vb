@@ -361,7 +361,6 @@ Partial Public Class Form263
                             End If
 
                         Next
-                        If jj4 = -1 Then jj4 = 0
                         Label31.Text = jj4 + 1
 
                     End If
