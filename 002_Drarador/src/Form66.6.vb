@@ -194,7 +194,6 @@ Partial Public Class Form66
                             ProgressBar2.Value = ppr
                         Next
                     Next
-                    If flat15 = -1 Then flat15 = 0
                     Label31.Text = CStr(flat15 + 1)
                 End If
             End If
