@@ -275,8 +275,6 @@ Partial Public Class Form77
                             data_set11.Reset()
                         End If
                     Next
-                    ' With no rows at all, nn is moved from -1 to 0 before the label is set.
-                    If nn = -1 Then nn = 0
                     Label35.Text = nn + 1
                 End If
                 ' Column visibility is reapplied after every search, so a changed flag shows on
