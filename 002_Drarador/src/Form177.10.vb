@@ -224,9 +224,6 @@ Partial Public Class Form177
                             data_set11.Reset()
                         End If
                     Next
-                    If bon_ass = -1 Then
-                        bon_ass = 0
-                    End If
                     Label31.Text = bon_ass + 1
                 End If
             End If
