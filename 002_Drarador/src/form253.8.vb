@@ -292,9 +292,6 @@ Partial Public Class form253
                                 Next i
                             End If
                         Next iii
-                        If oo = -1 Then
-                            oo = 0
-                        End If
                         Label31.Text = oo + 1
                     End If
                     ' Each bas flag shows its column only when it equals "1". Any other value,
