@@ -212,10 +212,6 @@ Partial Public Class Form217
                         End If
 
                     Next
-                    If b = -1 Then
-                        b = 0
-
-                    End If
                     Label31.Text = b + 1
                 End If
             End If
@@ -585,14 +581,14 @@ Partial Public Class Form217
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column27").Value) <= 1 Then
                                 DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = 1
                             End If
-                            cmb001.Dispose()
+                            cmb001.Items.Clear()
                             cmb001.Items.Add(data_row11.Item("unite1"))
                             cmb001.Items.Add(data_row11.Item("unite2"))
                             cmb001.Items.Add(data_row11.Item("unite3"))
                             ' The first unit is selected.
                             cmb001.Value = (data_row11.Item("unite1"))
 
-                            cmb002.Dispose()
+                            cmb002.Items.Clear()
                             cmb002.Items.Add(data_row11.Item("trem25"))
                             cmb002.Items.Add(data_row11.Item("trem28"))
                             cmb002.Items.Add(data_row11.Item("trem29"))
@@ -643,13 +639,13 @@ aze:
                                     DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = 1
                                 End If
 
-                                cmb001.Dispose()
+                                cmb001.Items.Clear()
                                 cmb001.Items.Add(data_row11.Item("unite1"))
                                 cmb001.Items.Add(data_row11.Item("unite2"))
                                 cmb001.Items.Add(data_row11.Item("unite3"))
                                 cmb001.Value = (data_row11.Item("unite1"))
 
-                                cmb002.Dispose()
+                                cmb002.Items.Clear()
                                 cmb002.Items.Add(data_row11.Item("trem25"))
                                 cmb002.Items.Add(data_row11.Item("trem28"))
                                 cmb002.Items.Add(data_row11.Item("trem29"))
