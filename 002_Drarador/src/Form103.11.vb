@@ -149,7 +149,7 @@ Partial Public Class Form103
                                             cbo1 = DataGridView1.Rows(mow_data1_row1).Cells("Column4")
                                             cbo2 = DataGridView1.Rows(mow_data1_row1).Cells("Column19")
 
-                                            cbo1.Dispose()
+                                            cbo1.Items.Clear()
                                             cbo1.Items.Add(data_row14("unite1"))
                                             cbo1.Items.Add(data_row14("unite2"))
                                             cbo1.Items.Add(data_row14("unite3"))
@@ -157,7 +157,7 @@ Partial Public Class Form103
                                             ' row, which need not be unite1.
                                             cbo1.Value = unit1
 
-                                            cbo2.Dispose()
+                                            cbo2.Items.Clear()
                                             cbo2.Items.Add(data_row14("trem25"))
                                             cbo2.Items.Add(data_row14("trem28"))
                                             cbo2.Items.Add(data_row14("trem29"))
@@ -307,13 +307,13 @@ Partial Public Class Form103
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = coos2
                                     End If
 
-                                    cbo.Dispose()
+                                    cbo.Items.Clear()
                                     cbo.Items.Add(data_row11("unite1"))
                                     cbo.Items.Add(data_row11("unite2"))
                                     cbo.Items.Add(data_row11("unite3"))
                                     cbo.Value = data_row11("unite1")
 
-                                    cbo3.Dispose()
+                                    cbo3.Items.Clear()
                                     cbo3.Items.Add(data_row11("trem25"))
                                     cbo3.Items.Add(data_row11("trem28"))
                                     cbo3.Items.Add(data_row11("trem29"))
@@ -604,13 +604,13 @@ Partial Public Class Form103
                                             cbo1 = DataGridView1.Rows(mow_data1_row1).Cells("Column4")
                                             cbo2 = DataGridView1.Rows(mow_data1_row1).Cells("Column19")
 
-                                            cbo1.Dispose()
+                                            cbo1.Items.Clear()
                                             cbo1.Items.Add(data_row14("unite1"))
                                             cbo1.Items.Add(data_row14("unite2"))
                                             cbo1.Items.Add(data_row14("unite3"))
                                             cbo1.Value = unit1
 
-                                            cbo2.Dispose()
+                                            cbo2.Items.Clear()
                                             cbo2.Items.Add(data_row14("trem25"))
                                             cbo2.Items.Add(data_row14("trem28"))
                                             cbo2.Items.Add(data_row14("trem29"))
@@ -715,12 +715,12 @@ Partial Public Class Form103
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = coos2
                                     End If
 
-                                    cbo.Dispose()
+                                    cbo.Items.Clear()
                                     cbo.Items.Add(data_row11("unite1"))
                                     cbo.Items.Add(data_row11("unite2"))
                                     cbo.Items.Add(data_row11("unite3"))
                                     cbo.Value = data_row11("unite1")
-                                    cbo3.Dispose()
+                                    cbo3.Items.Clear()
                                     cbo3.Items.Add(data_row11("trem25"))
                                     cbo3.Items.Add(data_row11("trem28"))
                                     cbo3.Items.Add(data_row11("trem29"))
