@@ -101,7 +101,7 @@ Partial Public Class Form143
                         DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = 1
                     End If
 
-                    user.Dispose()
+                    user.Items.Clear()
                     ' The unit combo gets the product's three unit names, in order unite1,
                     ' unite2, unite3. The first one becomes the selected value below.
                     user.Items.Add(data_row11.Item("unite1"))
@@ -224,7 +224,7 @@ Partial Public Class Form143
                                 DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = 0
                             End If
 
-                            user.Dispose()
+                            user.Items.Clear()
                             user.Items.Add(data_row11.Item("unite1"))
                             user.Items.Add(data_row11.Item("unite2"))
                             user.Items.Add(data_row11.Item("unite3"))
@@ -331,7 +331,7 @@ Partial Public Class Form143
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = 0
                                     End If
 
-                                    user.Dispose()
+                                    user.Items.Clear()
                                     user.Items.Add(data_row11.Item("unite1"))
                                     user.Items.Add(data_row11.Item("unite2"))
                                     user.Items.Add(data_row11.Item("unite3"))
@@ -397,7 +397,7 @@ Partial Public Class Form143
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = 0
                                     End If
 
-                                    user.Dispose()
+                                    user.Items.Clear()
                                     user.Items.Add(data_row11.Item("unite1"))
                                     user.Items.Add(data_row11.Item("unite2"))
                                     user.Items.Add(data_row11.Item("unite3"))
@@ -472,7 +472,7 @@ Partial Public Class Form143
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = 0
                                     End If
 
-                                    user.Dispose()
+                                    user.Items.Clear()
                                     user.Items.Add(data_row11.Item("unite1"))
                                     user.Items.Add(data_row11.Item("unite2"))
                                     user.Items.Add(data_row11.Item("unite3"))
@@ -548,7 +548,7 @@ Partial Public Class Form143
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = 0
                                     End If
 
-                                    user.Dispose()
+                                    user.Items.Clear()
                                     user.Items.Add(data_row11.Item("unite1"))
                                     user.Items.Add(data_row11.Item("unite2"))
                                     user.Items.Add(data_row11.Item("unite3"))
