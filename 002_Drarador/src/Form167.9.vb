@@ -94,7 +94,7 @@ Partial Public Class Form167
                             If coos2 <> 0 Then
                                 DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = coos2
                             End If
-                            Combo15.Dispose()
+                            Combo15.Items.Clear()
                             ' The unit list offers the item's three units and selects the first.
                             Combo15.Items.Add(data_row11("unite1"))
                             Combo15.Items.Add(data_row11("unite2"))
@@ -102,7 +102,7 @@ Partial Public Class Form167
                             Combo15.Value = data_row11("unite1")
 
 
-                            Combo16.Dispose()
+                            Combo16.Items.Clear()
                             ' The list is filled from trem25, trem28 and trem29, and trem25 is
                             ' selected.
                             Combo16.Items.Add(data_row11("trem25"))
@@ -243,14 +243,14 @@ Partial Public Class Form167
                             If coos2 <> 0 Then
                                 DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = coos2
                             End If
-                            Combo15.Dispose()
+                            Combo15.Items.Clear()
                             Combo15.Items.Add(data_row11("unite1"))
                             Combo15.Items.Add(data_row11("unite2"))
                             Combo15.Items.Add(data_row11("unite3"))
                             Combo15.Value = data_row11("unite1")
 
 
-                            Combo16.Dispose()
+                            Combo16.Items.Clear()
                             Combo16.Items.Add(data_row11("trem25"))
                             Combo16.Items.Add(data_row11("trem28"))
                             Combo16.Items.Add(data_row11("trem29"))
