@@ -189,7 +189,7 @@ Partial Public Class Form176
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column8").Value) <= 0 Then
                                 DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = "0"
                             End If
-                            cel5.Dispose()
+                            cel5.Items.Clear()
                             ' Items are added before Value is set, because a combo cell's value
                             ' has to appear in its item list. The first unit, unite1, is the
                             ' default.
@@ -197,7 +197,7 @@ Partial Public Class Form176
                             cel5.Items.Add(data_row11("unite2"))
                             cel5.Items.Add(data_row11("unite3"))
                             cel5.Value = data_row11("unite1")
-                            cel6.Dispose()
+                            cel6.Items.Clear()
                             ' Same order here: three choices first, then trem25 as the default.
                             cel6.Items.Add(data_row11("trem25"))
                             cel6.Items.Add(data_row11("trem28"))
@@ -312,12 +312,12 @@ Partial Public Class Form176
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column8").Value) <= 0 Then
                                 DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = "0"
                             End If
-                            cel5.Dispose()
+                            cel5.Items.Clear()
                             cel5.Items.Add(data_row11("unite1"))
                             cel5.Items.Add(data_row11("unite2"))
                             cel5.Items.Add(data_row11("unite3"))
                             cel5.Value = data_row11("unite1")
-                            cel6.Dispose()
+                            cel6.Items.Clear()
                             cel6.Items.Add(data_row11("trem25"))
                             cel6.Items.Add(data_row11("trem28"))
                             cel6.Items.Add(data_row11("trem29"))
