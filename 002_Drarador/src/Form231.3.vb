@@ -86,7 +86,7 @@ Partial Public Class Form231
                         DataGridView2(2, mow_data1_row).Value = 1
 
                     End If
-                    combo0.Dispose()
+                    combo0.Items.Clear()
                     ' The unit list is always filled with unite1, unite2 and unite3 in that order.
                     ' unite1 is chosen, so a new row starts in the first unit.
                     combo0.Items.Add(data_row11("unite1"))
@@ -162,7 +162,7 @@ Partial Public Class Form231
                                 DataGridView2(2, mow_data1_row).Value = 1
 
                             End If
-                            combo0.Dispose()
+                            combo0.Items.Clear()
                             combo0.Items.Add(data_row11("unite1"))
                             combo0.Items.Add(data_row11("unite2"))
                             combo0.Items.Add(data_row11("unite3"))
@@ -238,7 +238,7 @@ Partial Public Class Form231
                                         DataGridView2(2, mow_data1_row).Value = 1
 
                                     End If
-                                    combo11.Dispose()
+                                    combo11.Items.Clear()
                                     combo11.Items.Add(data_row11("unite1"))
                                     combo11.Items.Add(data_row11("unite2"))
                                     combo11.Items.Add(data_row11("unite3"))
@@ -286,7 +286,7 @@ Partial Public Class Form231
                                         DataGridView2(2, mow_data1_row).Value = 1
 
                                     End If
-                                    combo0.Dispose()
+                                    combo0.Items.Clear()
                                     combo0.Items.Add(data_row11("unite1"))
                                     combo0.Items.Add(data_row11("unite2"))
                                     combo0.Items.Add(data_row11("unite3"))
@@ -332,7 +332,7 @@ Partial Public Class Form231
                                         DataGridView2(2, mow_data1_row).Value = 1
 
                                     End If
-                                    combo0.Dispose()
+                                    combo0.Items.Clear()
                                     combo0.Items.Add(data_row11("unite1"))
                                     combo0.Items.Add(data_row11("unite2"))
                                     combo0.Items.Add(data_row11("unite3"))
@@ -390,7 +390,7 @@ Partial Public Class Form231
                                         DataGridView2(2, mow_data1_row).Value = 1
 
                                     End If
-                                    combo0.Dispose()
+                                    combo0.Items.Clear()
                                     combo0.Items.Add(data_row11("unite1"))
                                     combo0.Items.Add(data_row11("unite2"))
                                     combo0.Items.Add(data_row11("unite3"))
