@@ -154,12 +154,12 @@ Partial Public Class Form251
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column8").Value = 0
                                         Dim comboC21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row1).Cells("Column4"), DataGridViewComboBoxCell)
                                         Dim comboC31 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row1).Cells("Column19"), DataGridViewComboBoxCell)
-                                        comboC21.Dispose()
+                                        comboC21.Items.Clear()
                                         comboC21.Items.Add(data_row14("unite1"))
                                         comboC21.Items.Add(data_row14("unite2"))
                                         comboC21.Items.Add(data_row14("unite3"))
                                         comboC21.Value = a3
-                                        comboC31.Dispose()
+                                        comboC31.Items.Clear()
                                         comboC31.Items.Add(data_row14("trem25"))
                                         comboC31.Items.Add(data_row14("trem28"))
                                         comboC31.Items.Add(data_row14("trem29"))
@@ -328,12 +328,12 @@ Partial Public Class Form251
                                 End If
                                 ' The unit list is rebuilt from the item's three unit fields, and
                                 ' unite1 is selected.
-                                comboC2.Dispose()
+                                comboC2.Items.Clear()
                                 comboC2.Items.Add(data_row11("unite1"))
                                 comboC2.Items.Add(data_row11("unite2"))
                                 comboC2.Items.Add(data_row11("unite3"))
                                 comboC2.Value = data_row11("unite1")
-                                comboC3.Dispose()
+                                comboC3.Items.Clear()
                                 comboC3.Items.Add(data_row11("trem25"))
                                 comboC3.Items.Add(data_row11("trem28"))
                                 comboC3.Items.Add(data_row11("trem29"))
@@ -621,12 +621,12 @@ Partial Public Class Form251
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column8").Value = 0
                                         Dim comboC21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row1).Cells("Column4"), DataGridViewComboBoxCell)
                                         Dim comboC31 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row1).Cells("Column19"), DataGridViewComboBoxCell)
-                                        comboC21.Dispose()
+                                        comboC21.Items.Clear()
                                         comboC21.Items.Add(data_row14("unite1"))
                                         comboC21.Items.Add(data_row14("unite2"))
                                         comboC21.Items.Add(data_row14("unite3"))
                                         comboC21.Value = a3
-                                        comboC31.Dispose()
+                                        comboC31.Items.Clear()
                                         comboC31.Items.Add(data_row14("trem25"))
                                         comboC31.Items.Add(data_row14("trem28"))
                                         comboC31.Items.Add(data_row14("trem29"))
@@ -758,12 +758,12 @@ Partial Public Class Form251
                                 Else
                                     DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = coos2
                                 End If
-                                comboC2.Dispose()
+                                comboC2.Items.Clear()
                                 comboC2.Items.Add(data_row11("unite1"))
                                 comboC2.Items.Add(data_row11("unite2"))
                                 comboC2.Items.Add(data_row11("unite3"))
                                 comboC2.Value = data_row11("unite1")
-                                comboC3.Dispose()
+                                comboC3.Items.Clear()
                                 comboC3.Items.Add(data_row11("trem25"))
                                 comboC3.Items.Add(data_row11("trem28"))
                                 comboC3.Items.Add(data_row11("trem29"))
