@@ -80,7 +80,7 @@ Partial Public Class Form62
                             .Item(2, mow_data1_row).Value = 1
                         End If
 
-                        combo1.Dispose()
+                        combo1.Items.Clear()
                         ' The three units are offered in the order unite1, unite2, unite3, and
                         ' unite1 is preselected.
                         combo1.Items.Add(data_row11.Item("unite1"))
@@ -154,7 +154,7 @@ Partial Public Class Form62
                                     .Item(2, mow_data1_row).Value = 1
                                 End If
 
-                                combo1.Dispose()
+                                combo1.Items.Clear()
                                 combo1.Items.Add(data_row11.Item("unite1"))
                                 combo1.Items.Add(data_row11.Item("unite2"))
                                 combo1.Items.Add(data_row11.Item("unite3"))
@@ -219,7 +219,7 @@ Partial Public Class Form62
                                         If Val(.Item(2, mow_data1_row).Value) <= 1 Then
                                             .Item(2, mow_data1_row).Value = 1
                                         End If
-                                        combo1.Dispose()
+                                        combo1.Items.Clear()
                                         combo1.Items.Add(data_row11.Item("unite1"))
                                         combo1.Items.Add(data_row11.Item("unite2"))
                                         combo1.Items.Add(data_row11.Item("unite3"))
@@ -265,7 +265,7 @@ Partial Public Class Form62
                                         If Val(.Item(2, mow_data1_row).Value) <= 1 Then
                                             .Item(2, mow_data1_row).Value = 1
                                         End If
-                                        combo1.Dispose()
+                                        combo1.Items.Clear()
                                         combo1.Items.Add(data_row11.Item("unite1"))
                                         combo1.Items.Add(data_row11.Item("unite2"))
                                         combo1.Items.Add(data_row11.Item("unite3"))
@@ -313,7 +313,7 @@ Partial Public Class Form62
                                             .Item(2, mow_data1_row).Value = 1
                                         End If
 
-                                        combo1.Dispose()
+                                        combo1.Items.Clear()
                                         combo1.Items.Add(data_row11.Item("unite1"))
                                         combo1.Items.Add(data_row11.Item("unite2"))
                                         combo1.Items.Add(data_row11.Item("unite3"))
@@ -364,7 +364,7 @@ Partial Public Class Form62
                                         If Val(.Item(2, mow_data1_row).Value) <= 1 Then
                                             .Item(2, mow_data1_row).Value = 1
                                         End If
-                                        combo1.Dispose()
+                                        combo1.Items.Clear()
                                         combo1.Items.Add(data_row11.Item("unite1"))
                                         combo1.Items.Add(data_row11.Item("unite2"))
                                         combo1.Items.Add(data_row11.Item("unite3"))
