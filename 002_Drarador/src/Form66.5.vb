@@ -122,7 +122,7 @@ Partial Public Class Form66
                         If Val(DataGridView1(3, mow_data1_row).Value) <= 1 Then
                             DataGridView1(3, mow_data1_row).Value = 1
                         End If
-                        cbc1.Dispose()
+                        cbc1.Items.Clear()
                         cbc1.Items.Add(data_row11.Item("unite1"))
                         cbc1.Items.Add(data_row11.Item("unite2"))
                         cbc1.Items.Add(data_row11.Item("unite3"))
@@ -179,7 +179,7 @@ Partial Public Class Form66
                                 If Val(DataGridView1(3, mow_data1_row).Value) <= 1 Then
                                     DataGridView1(3, mow_data1_row).Value = 1
                                 End If
-                                cbc1.Dispose()
+                                cbc1.Items.Clear()
                                 cbc1.Items.Add(data_row11.Item("unite1"))
                                 cbc1.Items.Add(data_row11.Item("unite2"))
                                 cbc1.Items.Add(data_row11.Item("unite3"))
@@ -241,7 +241,7 @@ Partial Public Class Form66
                                         If Val(DataGridView1(3, mow_data1_row).Value) <= 1 Then
                                             DataGridView1(3, mow_data1_row).Value = 1
                                         End If
-                                        cbc1.Dispose()
+                                        cbc1.Items.Clear()
                                         cbc1.Items.Add(data_row11.Item("unite1"))
                                         cbc1.Items.Add(data_row11.Item("unite2"))
                                         cbc1.Items.Add(data_row11.Item("unite3"))
@@ -276,7 +276,7 @@ Partial Public Class Form66
                                         If Val(DataGridView1(3, mow_data1_row).Value) <= 1 Then
                                             DataGridView1(3, mow_data1_row).Value = 1
                                         End If
-                                        cbc1.Dispose()
+                                        cbc1.Items.Clear()
                                         cbc1.Items.Add(data_row11.Item("unite1"))
                                         cbc1.Items.Add(data_row11.Item("unite2"))
                                         cbc1.Items.Add(data_row11.Item("unite3"))
@@ -315,7 +315,7 @@ Partial Public Class Form66
                                         If Val(DataGridView1(3, mow_data1_row).Value) <= 1 Then
                                             DataGridView1(3, mow_data1_row).Value = 1
                                         End If
-                                        cbc1.Dispose()
+                                        cbc1.Items.Clear()
                                         cbc1.Items.Add(data_row11.Item("unite1"))
                                         cbc1.Items.Add(data_row11.Item("unite2"))
                                         cbc1.Items.Add(data_row11.Item("unite3"))
@@ -354,7 +354,7 @@ Partial Public Class Form66
                                         If Val(DataGridView1(3, mow_data1_row).Value) <= 1 Then
                                             DataGridView1(3, mow_data1_row).Value = 1
                                         End If
-                                        cbc1.Dispose()
+                                        cbc1.Items.Clear()
                                         cbc1.Items.Add(data_row11.Item("unite1"))
                                         cbc1.Items.Add(data_row11.Item("unite2"))
                                         cbc1.Items.Add(data_row11.Item("unite3"))
