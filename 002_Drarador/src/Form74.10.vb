@@ -66,7 +66,7 @@ Partial Public Class Form74
                         ' Column3 must be a combo box column, otherwise DirectCast throws and the
                         ' whole pass ends in the Catch.
                         Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column3"), DataGridViewComboBoxCell)
-                        cell21.Dispose()
+                        cell21.Items.Clear()
                         cell21.Items.Add(data_row11.Item("unite1"))
                         cell21.Items.Add(data_row11.Item("unite2"))
                         cell21.Items.Add(data_row11.Item("unite3"))
@@ -157,7 +157,7 @@ Partial Public Class Form74
                                 End If
                                 Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column9"), DataGridViewComboBoxCell)
                                 Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column3"), DataGridViewComboBoxCell)
-                                cell21.Dispose()
+                                cell21.Items.Clear()
                                 cell21.Items.Add(data_row11.Item("unite1"))
                                 cell21.Items.Add(data_row11.Item("unite2"))
                                 cell21.Items.Add(data_row11.Item("unite3"))
@@ -226,7 +226,7 @@ Partial Public Class Form74
                                         End If
                                         Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column9"), DataGridViewComboBoxCell)
                                         Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column3"), DataGridViewComboBoxCell)
-                                        cell21.Dispose()
+                                        cell21.Items.Clear()
                                         cell21.Items.Add(data_row11.Item("unite1"))
                                         cell21.Items.Add(data_row11.Item("unite2"))
                                         cell21.Items.Add(data_row11.Item("unite3"))
@@ -272,7 +272,7 @@ Partial Public Class Form74
                                         End If
                                         Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column9"), DataGridViewComboBoxCell)
                                         Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column3"), DataGridViewComboBoxCell)
-                                        cell21.Dispose()
+                                        cell21.Items.Clear()
                                         cell21.Items.Add(data_row11.Item("unite1"))
                                         cell21.Items.Add(data_row11.Item("unite2"))
                                         cell21.Items.Add(data_row11.Item("unite3"))
@@ -323,7 +323,7 @@ Partial Public Class Form74
                                         End If
                                         Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column9"), DataGridViewComboBoxCell)
                                         Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column3"), DataGridViewComboBoxCell)
-                                        cell21.Dispose()
+                                        cell21.Items.Clear()
                                         cell21.Items.Add(data_row11.Item("unite1"))
                                         cell21.Items.Add(data_row11.Item("unite2"))
                                         cell21.Items.Add(data_row11.Item("unite3"))
@@ -376,7 +376,7 @@ Partial Public Class Form74
                                         End If
                                         Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column9"), DataGridViewComboBoxCell)
                                         Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView1.Rows(mow_data1_row).Cells("Column3"), DataGridViewComboBoxCell)
-                                        cell21.Dispose()
+                                        cell21.Items.Clear()
                                         cell21.Items.Add(data_row11.Item("unite1"))
                                         cell21.Items.Add(data_row11.Item("unite2"))
                                         cell21.Items.Add(data_row11.Item("unite3"))
@@ -483,7 +483,7 @@ Partial Public Class Form74
                     ' and the Catch shows A2195.
                     Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column47"), DataGridViewComboBoxCell)
                     Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column43"), DataGridViewComboBoxCell)
-                    cell21.Dispose()
+                    cell21.Items.Clear()
                     cell21.Items.Add(data_row11.Item("unite1"))
                     cell21.Items.Add(data_row11.Item("unite2"))
                     cell21.Items.Add(data_row11.Item("unite3"))
@@ -559,7 +559,7 @@ Partial Public Class Form74
                             End If
                             Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column47"), DataGridViewComboBoxCell)
                             Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column43"), DataGridViewComboBoxCell)
-                            cell21.Dispose()
+                            cell21.Items.Clear()
                             cell21.Items.Add(data_row11.Item("unite1"))
                             cell21.Items.Add(data_row11.Item("unite2"))
                             cell21.Items.Add(data_row11.Item("unite3"))
@@ -625,7 +625,7 @@ Partial Public Class Form74
                                     End If
                                     Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column47"), DataGridViewComboBoxCell)
                                     Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column43"), DataGridViewComboBoxCell)
-                                    cell21.Dispose()
+                                    cell21.Items.Clear()
                                     cell21.Items.Add(data_row11.Item("unite1"))
                                     cell21.Items.Add(data_row11.Item("unite2"))
                                     cell21.Items.Add(data_row11.Item("unite3"))
@@ -672,7 +672,7 @@ Partial Public Class Form74
                                     End If
                                     Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column47"), DataGridViewComboBoxCell)
                                     Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column43"), DataGridViewComboBoxCell)
-                                    cell21.Dispose()
+                                    cell21.Items.Clear()
                                     cell21.Items.Add(data_row11.Item("unite1"))
                                     cell21.Items.Add(data_row11.Item("unite2"))
                                     cell21.Items.Add(data_row11.Item("unite3"))
@@ -723,7 +723,7 @@ Partial Public Class Form74
                                     End If
                                     Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column47"), DataGridViewComboBoxCell)
                                     Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column43"), DataGridViewComboBoxCell)
-                                    cell21.Dispose()
+                                    cell21.Items.Clear()
                                     cell21.Items.Add(data_row11.Item("unite1"))
                                     cell21.Items.Add(data_row11.Item("unite2"))
                                     cell21.Items.Add(data_row11.Item("unite3"))
@@ -780,7 +780,7 @@ Partial Public Class Form74
                                     End If
                                     Dim cell11 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column47"), DataGridViewComboBoxCell)
                                     Dim cell21 As DataGridViewComboBoxCell = DirectCast(DataGridView4.Rows(mow_data1_row).Cells("Column43"), DataGridViewComboBoxCell)
-                                    cell21.Dispose()
+                                    cell21.Items.Clear()
                                     cell21.Items.Add(data_row11.Item("unite1"))
                                     cell21.Items.Add(data_row11.Item("unite2"))
                                     cell21.Items.Add(data_row11.Item("unite3"))
