@@ -164,7 +164,7 @@ Partial Public Class form253
                                             Dim cbonam1 As DataGridViewComboBoxCell = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column4"), DataGridViewComboBoxCell)
                                             Dim cbotem11 As DataGridViewComboBoxCell = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column19"), DataGridViewComboBoxCell)
 
-                                            cbonam1.Dispose()
+                                            cbonam1.Items.Clear()
                                             cbonam1.Items.Add((data_row14("unite1")))
                                             cbonam1.Items.Add((data_row14("unite2")))
                                             cbonam1.Items.Add((data_row14("unite3")))
@@ -174,7 +174,7 @@ Partial Public Class form253
                                             ' the cell.
                                             cbonam1.Value = nme2_unite
 
-                                            cbotem11.Dispose()
+                                            cbotem11.Items.Clear()
                                             cbotem11.Items.Add((data_row14("trem25")))
                                             cbotem11.Items.Add((data_row14("trem28")))
                                             cbotem11.Items.Add((data_row14("trem29")))
@@ -362,14 +362,14 @@ Partial Public Class form253
                                     End If
 
 
-                                    cbonam.Dispose()
+                                    cbonam.Items.Clear()
 
                                     cbonam.Items.Add((data_row11("unite1")))
                                     cbonam.Items.Add((data_row11("unite2")))
                                     cbonam.Items.Add((data_row11("unite3")))
 
                                     cbonam.Value = data_row11("unite1")
-                                    cbotem1.Dispose()
+                                    cbotem1.Items.Clear()
                                     cbotem1.Items.Add((data_row11("trem25")))
                                     cbotem1.Items.Add((data_row11("trem28")))
                                     cbotem1.Items.Add((data_row11("trem29")))
@@ -689,14 +689,14 @@ Partial Public Class form253
                                             Dim cbonam1 As DataGridViewComboBoxCell = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column4"), DataGridViewComboBoxCell)
                                             Dim cbotem11 As DataGridViewComboBoxCell = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column19"), DataGridViewComboBoxCell)
 
-                                            cbonam1.Dispose()
+                                            cbonam1.Items.Clear()
                                             cbonam1.Items.Add((data_row14("unite1")))
                                             cbonam1.Items.Add((data_row14("unite2")))
                                             cbonam1.Items.Add((data_row14("unite3")))
 
                                             cbonam1.Value = nme2_unite
 
-                                            cbotem11.Dispose()
+                                            cbotem11.Items.Clear()
                                             cbotem11.Items.Add((data_row14("trem25")))
                                             cbotem11.Items.Add((data_row14("trem28")))
                                             cbotem11.Items.Add((data_row14("trem29")))
@@ -844,7 +844,7 @@ Partial Public Class form253
 
                                     End If
 
-                                    cbonam.Dispose()
+                                    cbonam.Items.Clear()
 
                                     cbonam.Items.Add((data_row11("unite1")))
                                     cbonam.Items.Add((data_row11("unite2")))
@@ -852,7 +852,7 @@ Partial Public Class form253
 
                                     cbonam.Value = data_row11("unite1")
 
-                                    cbotem1.Dispose()
+                                    cbotem1.Items.Clear()
                                     cbotem1.Items.Add((data_row11("trem25")))
                                     cbotem1.Items.Add((data_row11("trem28")))
                                     cbotem1.Items.Add((data_row11("trem29")))
