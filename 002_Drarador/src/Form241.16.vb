@@ -61,7 +61,7 @@ Partial Public Class Form241
             ' DataGridView1 must have a row for every ticked item before the fill loop, because
             ' the loop only writes into existing rows.
             If Me.DataGridView1.Rows.Count < Xr Then
-                DataGridView1.Rows.Add(CInt(Xr) - 300)
+                DataGridView1.Rows.Add(CInt(Xr) - DataGridView1.Rows.Count)
                 ' Colouring and numbering are redone because rows were just added.
                 Coloring_rows_DataGridView(DataGridView1)
                 AutoNumberDataGridRows(DataGridView1)
@@ -140,7 +140,7 @@ Partial Public Class Form241
                                     DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = 1
                                 End If
 
-                                cell_4.Dispose()
+                                cell_4.Items.Clear()
                                 cell_4.Items.Add(data_row11.Item("unite1"))
                                 cell_4.Items.Add(data_row11.Item("unite2"))
                                 cell_4.Items.Add(data_row11.Item("unite3"))
@@ -234,7 +234,7 @@ Partial Public Class Form241
                                     DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = 1
                                 End If
 
-                                cell_4.Dispose()
+                                cell_4.Items.Clear()
                                 cell_4.Items.Add(data_row11.Item("unite1"))
                                 cell_4.Items.Add(data_row11.Item("unite2"))
                                 cell_4.Items.Add(data_row11.Item("unite3"))
