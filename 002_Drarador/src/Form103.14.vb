@@ -350,7 +350,7 @@ Partial Public Class Form103
                     amok = "1"
                 End If
                 ' Only a flagged limit breach goes on to be listed in ListView3.
-                If amok = "0" Then
+                If (tbal > ul Or ul = 0) And (tbal < ll Or ll = 0) Then
                     Exit Sub
                 End If
                 ' Every amount is shown in the unit the quantity was entered in, using the same
