@@ -504,7 +504,7 @@ Partial Public Class Form217
                     qq = cc12 - ll
                     amok = 1
                 End If
-                If amok = 0 Then
+                If cc12 > ul And cc12 < ll Then
                     Exit Sub
                 End If
                 ul = CDbl(ul.ToString(countn))
