@@ -29,8 +29,8 @@ Partial Public Class Form241
                 first = 0
                 ' With ucda = 1, a user may open only invoices they own. On someone else's
                 ' invoice, btm picks the search direction: 1 looks at lower numbers, 2 at higher.
-                ' Both queries sort ascending and take the last row, so the largest matching
-                ' number is used in either direction.
+                ' btm 1 sorts ascending and btm 2 descending, and the last row is taken, so the
+                ' nearest matching number is used in either direction.
                 If ucda = 1 Then
                     dd1 = Val(ToolStripTextBox1.Text.Trim)
                     dd = Modify_num(dd1)
@@ -47,7 +47,7 @@ Partial Public Class Form241
                             If btm = 1 Then
                                 strSQL20 = "select * from bill4 where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                             ElseIf btm = 2 Then
-                                strSQL20 = "select * from bill4 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                                strSQL20 = "select * from bill4 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
                             End If
                             data_adapter20 = New SqlDataAdapter(strSQL20, CSUD)
                             data_adapter20.SelectCommand.Parameters.AddWithValue("@bname", If(user_name, ""))
@@ -60,10 +60,9 @@ Partial Public Class Form241
                                 ToolStripTextBox1.Text = Val(data_row20("bnumber"))
                             Else
                                 ' No permitted invoice was found, so the box is reset to the
-                                ' invoice shown before and nothing is loaded.
+                                ' invoice shown before, which is then loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill115
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -94,7 +93,6 @@ Partial Public Class Form241
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill115
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -406,9 +404,9 @@ Partial Public Class Form241
                     qq = mgm2 - ll
                     amok = 1
                 End If
-                ' amok is only ever set to 1 here, so the caller must reset it to 0 before each
-                ' call.
-                If amok = 0 Then
+                ' Only a line outside its own limits is listed. amok may already be 1 from an
+                ' earlier line.
+                If mgm2 > ul And mgm2 < ll Then
                     Exit Sub
                 End If
                 ul = CDbl(ul.ToString(countn))
