@@ -346,9 +346,9 @@ Partial Public Class Form251
                     qq = ddc - ll
                     amok = "1"
                 End If
-                ' amok is a form field that this method only ever sets to 1, so this exit applies
-                ' only while the caller holds it at 0.
-                If amok = "0" Then
+                ' Only a line outside its own limits is listed. amok may already be "1" from an
+                ' earlier line.
+                If (ddc > ul Or ul = 0) And (ddc < ll Or ll = 0) Then
                     Exit Sub
                 End If
                 Dim eps1 As Decimal
