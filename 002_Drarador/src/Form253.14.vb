@@ -340,9 +340,9 @@ Partial Public Class form253
                             amok = "1"
                         End If
 
-                        ' amok is a form field, not a local, so its value carries over between
-                        ' calls.
-                        If amok = "0" Then
+                        ' Only a line outside its own limits is listed. amok, a form field, may
+                        ' already be "1" from an earlier line.
+                        If (t7 > ul Or ul = 0) And (t7 < ll Or ll = 0) Then
                             Exit Sub
                         End If
 
