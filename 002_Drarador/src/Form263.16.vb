@@ -314,7 +314,7 @@ Partial Public Class Form263
                     amok = "1"
                 End If
 
-                If amok = "0" Then
+                If (bal > ul Or ul = "0") And (bal < ll Or ll = "0") Then
                     Exit Sub
                 End If
                 ' Every figure is divided by the same factor, so the row reads wholly in the unit
