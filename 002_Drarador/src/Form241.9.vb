@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Math
 Partial Public Class Form241
     Inherits System.Windows.Forms.Form
+    Private esc_list As Boolean = False
 
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
@@ -388,10 +389,10 @@ Partial Public Class Form241
                     ComboBox1.Text = "آجل"
                     ComboBox1.Enabled = False
                 End If
-            End If
-            TextBox4.Text = data_row22.Item("trea24")
-            If Val(TextBox4.Text.Trim) = 0 Then
-                TextBox4.Text = ""
+                TextBox4.Text = data_row22.Item("trea24")
+                If Val(TextBox4.Text.Trim) = 0 Then
+                    TextBox4.Text = ""
+                End If
             End If
 
             ' datese22 is whatever the last lookup stored. It is not refreshed from
@@ -416,14 +417,19 @@ Partial Public Class Form241
             ListBox2_DoubleClick(sender, e)
         End If
         If e.KeyChar = Chr(27) Then
+            esc_list = True
             ListBox2.Visible = False
             TextBox2.Focus()
             TextBox2.SelectAll()
+            esc_list = False
         End If
     End Sub
 
     Private Sub ListBox2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.Leave
         Try
+            If esc_list Then
+                Exit Sub
+            End If
             ' With exactly one item, that item is taken even if it is not selected.
             If ListBox2.Items.Count - 1 = 0 Then
                 ado = 1
@@ -432,6 +438,7 @@ Partial Public Class Form241
                 ado = 1
                 TextBox2.Text = ListBox2.SelectedItem
             End If
+            ado = 0
             query22 = "select * from treetable where acom = @acom "
             data_adapter22 = New SqlDataAdapter(query22, CSUD)
             data_adapter22.SelectCommand.Parameters.AddWithValue("@acom", TextBox2.Text.Trim)
