@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Partial Public Class Form143
     Inherits System.Windows.Forms.Form
+    Private esc_list As Boolean = False
 
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
         Try
@@ -97,7 +98,7 @@ Partial Public Class Form143
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
 
-            ComboBox6.Text = data_row22("trea1")
+            If kk22 = 0 Then ComboBox6.Text = data_row22("trea1")
             ListBox2.Visible = False
             TextBox7.Focus()
         Catch ex As Exception
@@ -127,14 +128,19 @@ Partial Public Class Form143
         ' Escape drops the list and selects the typed text so it can be overwritten.
         If e.KeyChar = Chr(27) Then
 
+            esc_list = True
             ListBox2.Visible = False
             TextBox2.Focus()
             TextBox2.SelectAll()
+            esc_list = False
         End If
     End Sub
 
     Private Sub ListBox2_Leave(sender As Object, e As EventArgs) Handles ListBox2.Leave
         Try
+            If esc_list Then
+                Exit Sub
+            End If
             ' A single entry is taken even if nothing was selected. Otherwise the selected item is
             ' used.
             If ListBox2.Items.Count - 1 = 0 Then
@@ -145,6 +151,7 @@ Partial Public Class Form143
                 TextBox2.Text = ListBox2.SelectedItem
 
             End If
+            ado = 0
 
             query22 = "select * from treetable where acom = @acom "
 
@@ -171,7 +178,7 @@ Partial Public Class Form143
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
 
-            ComboBox6.Text = data_row22("trea1")
+            If kk22 = 0 Then ComboBox6.Text = data_row22("trea1")
             ListBox2.Visible = False
             TextBox7.Focus()
         Catch ex As Exception
