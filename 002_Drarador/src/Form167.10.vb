@@ -8,6 +8,7 @@ Imports System.Data
 
 Partial Public Class Form167
     Inherits System.Windows.Forms.Form
+    Private esc_list As Boolean = False
 
     Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
 
@@ -471,9 +472,11 @@ kh1:
         End If
         If Asc(e.KeyChar) = 27 Then
 
+            esc_list = True
             Me.ListBox2.Visible = False
             Me.TextBox2.Focus()
             Me.TextBox2.SelectAll()
+            esc_list = False
 
         End If
 
@@ -481,6 +484,9 @@ kh1:
 
     Private Sub ListBox2_Leave(sender As Object, e As EventArgs) Handles ListBox2.Leave
         Try
+            If esc_list Then
+                Exit Sub
+            End If
 
             ' A single item is taken even when it is not selected. Otherwise the selected item is
             ' used.
@@ -493,6 +499,7 @@ kh1:
                 Me.TextBox2.Text = Me.ListBox2.SelectedItem
 
             End If
+            Me.ado = 0
 
             query22 = "select * from treetable where acom = @acom "
             data_adapter22 = New SqlDataAdapter(query22, CSUD)
