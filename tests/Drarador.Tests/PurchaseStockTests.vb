@@ -220,6 +220,39 @@ Public Class PurchaseStockTests
         End Try
     End Sub
 
+    ' Invoices > purchase invoice (Form115): a name typed in part, found by the item's search words (trem2), gives
+    ' the line the item's VAT kind (Column24, which the tax total reads), as an item found by its whole name does.
+    <Fact>
+    Public Sub APartNameGivesTheLineTheItemsVatKind()
+        Dim f = Company()
+        Accounts(f)
+        If Rows("select * from treetable1 where mnumber = 'B26P5'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = "B26P5" : d.TextBox18.Text = "منقلة شراء ب26" : d.TextBox6.Text = "3"
+                            d.ComboBox7.Text = CStr(Rows("select * from treetable where anumber = '2621'").Single()("acom"))
+                            ' The second VAT kind, stored as trem62 "2".
+                            d.ComboBox15.Text = CStr(d.ComboBox15.Items(1))
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Assert.Equal("2", CStr(Rows("select * from treetable1 where mnumber = 'B26P5'").Single()("trem62")))
+        Dim wasShow = bnshow, wasName = bas134
+        bnshow = 1 : bas134 = "0"
+        Try
+            WithScreens(Sub(boxes)
+                            Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                            Edit(p.DataGridView1, "Column2", "منقلة شراء")
+                            Assert.True(2 = Val(CStr(p.DataGridView1.Rows(0).Cells("Column24").Value)), String.Join(" // ", boxes.Texts))
+                        End Sub)
+        Finally
+            bnshow = wasShow : bas134 = wasName
+        End Try
+    End Sub
+
     ' A second store beside the company's first (as FormEventsBTests adds that one); the two store names.
     Private Function TwoStores() As String()
         If Rows("select * from stores1 where sname = 'B26 مستودع'").Count = 0 Then
