@@ -159,7 +159,7 @@ Partial Public Class Form263
                                         Combo_CP_unite = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column4"), DataGridViewComboBoxCell)
                                         Combo_CQ_unite = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column19"), DataGridViewComboBoxCell)
 
-                                        Combo_CP_unite.Dispose()
+                                        Combo_CP_unite.Items.Clear()
 
                                         Combo_CP_unite.Items.Add(data_row14("unite1"))
                                         Combo_CP_unite.Items.Add(data_row14("unite2"))
@@ -169,7 +169,7 @@ Partial Public Class Form263
                                         ' makes the grid raise DataError when the cell is shown.
                                         Combo_CP_unite.Value = taa07
 
-                                        Combo_CQ_unite.Dispose()
+                                        Combo_CQ_unite.Items.Clear()
 
                                         Combo_CQ_unite.Items.Add(data_row14("trem25"))
                                         Combo_CQ_unite.Items.Add(data_row14("trem28"))
@@ -357,14 +357,14 @@ Partial Public Class Form263
 
                                 ' The unit lists are rebuilt from the item's three units. The
                                 ' default unit is unite1.
-                                Combo_CP_unite.Dispose()
+                                Combo_CP_unite.Items.Clear()
 
                                 Combo_CP_unite.Items.Add(data_row11("unite1"))
                                 Combo_CP_unite.Items.Add(data_row11("unite2"))
                                 Combo_CP_unite.Items.Add(data_row11("unite3"))
                                 Combo_CP_unite.Value = data_row11("unite1")
 
-                                Combo_CQ_unite.Dispose()
+                                Combo_CQ_unite.Items.Clear()
 
                                 Combo_CQ_unite.Items.Add(data_row11("trem25"))
                                 Combo_CQ_unite.Items.Add(data_row11("trem28"))
@@ -679,14 +679,14 @@ Partial Public Class Form263
                                             Combo_CP_unite = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column4"), DataGridViewComboBoxCell)
                                             Combo_CQ_unite = CType(DataGridView1.Rows(mow_data1_row1).Cells("Column19"), DataGridViewComboBoxCell)
 
-                                            Combo_CP_unite.Dispose()
+                                            Combo_CP_unite.Items.Clear()
 
                                             Combo_CP_unite.Items.Add(data_row14("unite1"))
                                             Combo_CP_unite.Items.Add(data_row14("unite2"))
                                             Combo_CP_unite.Items.Add(data_row14("unite3"))
                                             Combo_CP_unite.Value = taa07
 
-                                            Combo_CQ_unite.Dispose()
+                                            Combo_CQ_unite.Items.Clear()
 
                                             Combo_CQ_unite.Items.Add(data_row14("trem25"))
                                             Combo_CQ_unite.Items.Add(data_row14("trem28"))
@@ -825,14 +825,14 @@ Partial Public Class Form263
                                         DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = coos2
                                     End If
 
-                                    Combo_CP_unite.Dispose()
+                                    Combo_CP_unite.Items.Clear()
 
                                     Combo_CP_unite.Items.Add(data_row11("unite1"))
                                     Combo_CP_unite.Items.Add(data_row11("unite2"))
                                     Combo_CP_unite.Items.Add(data_row11("unite3"))
                                     Combo_CP_unite.Value = data_row11("unite1")
 
-                                    Combo_CQ_unite.Dispose()
+                                    Combo_CQ_unite.Items.Clear()
 
                                     Combo_CQ_unite.Items.Add(data_row11("trem25"))
                                     Combo_CQ_unite.Items.Add(data_row11("trem28"))
