@@ -339,9 +339,7 @@ Partial Public Class Form241
                         If total4 > 0 Then
                             persent = ((cou2 * Me.DataGridView1.Rows(i).Cells("Column7").Value) + (total4 * moos)) / (total4 + cou2)
                         Else
-                            ' Unlike the other two branches, this fallback uses Column8 rather
-                            ' than Column7.
-                            persent = Me.DataGridView1.Rows(i).Cells("Column8").Value
+                            persent = Me.DataGridView1.Rows(i).Cells("Column7").Value
                         End If
 
                         sis = Me.DataGridView1.Rows(i).Cells("Column7").Value / tres
@@ -512,7 +510,7 @@ Partial Public Class Form241
             ' ledger and the daily journal. It is skipped only when the text is exactly "0".
             If TextBox8.Text.Trim <> "0" Then
                 Insert_record1(m_count3, caxb4, 0, ComboBox9.Text, "مصاريف نقل فاتورة مرتجع مرتجع مشتريات " & decl, datese, now_number_bill115, Debit_credit, TextBox7.Text.Trim, 0, old_orderz, 0, "", 0, d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
-                Insert_record1(box3, "0", caxb4, ComboBox10.Text, "مصاريف نقل فاتورة مرتجع مرتجع مشتريات " & decl, datese, now_number_bill115, Debit_credit, "0", TextBox7.Text.Trim, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
+                Insert_record1(box3, "0", caxb4, ComboBox10.Text, "مصاريف نقل فاتورة مرتجع مرتجع مشتريات " & decl, datese, now_number_bill115, Debit_credit, TextBox7.Text.Trim, 0, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, "", "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                 Insert_record9("daily", caxb4, "0", ComboBox9.Text, decl, datese, Debit_credit & " " & now_number_bill115, Debit_credit, ToolStripLabel3.Text, DomainUpDown1.Text, 0, old_orderz, 0, 0, 0,
                d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, "", code_m, now_number_bill115, "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
