@@ -549,7 +549,7 @@ Partial Public Class Form241
                             DataGridView1.Rows(z).Cells("Column22").Value = DataGridView1.Rows(z).Cells("Column9").Value + visible1
 
 
-                            DataGridView1.Rows(z).Cells("Column23").Value = DataGridView1.Rows(z).Cells("Column10").Value * DataGridView1.Rows(z).Cells("Column3").Value
+                            DataGridView1.Rows(z).Cells("Column23").Value = DataGridView1.Rows(z).Cells("Column22").Value * DataGridView1.Rows(z).Cells("Column3").Value
 
                         Else
 
