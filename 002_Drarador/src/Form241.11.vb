@@ -9,7 +9,7 @@ Partial Public Class Form241
     ''' <summary>
     ''' Works out the unit price of item t1 (code t5) in unit t4 by price kind t3, with t2 as the
     ''' customer account. Results go to d_price, Pvat, vat_k, cost and br11. Errors show a message
-    ''' box and leave earlier values in place.
+    ''' box, set d_price to 0 and leave the other results as they were.
     ''' </summary>
     Sub Get_price_un(t1 As String, t2 As String, t3 As String, t4 As String, t5 As String)
 
@@ -295,6 +295,8 @@ Partial Public Class Form241
                 d_price = 0
             End If
         Catch ex As Exception
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A5253")
         End Try
     End Sub
