@@ -220,6 +220,53 @@ Public Class PurchaseStockTests
         End Try
     End Sub
 
+    ' Invoices > purchase invoice (Form115): two boxes of an item whose second unit is a box of 12, bought at 24 a box,
+    ' keep the cost of a piece (2) on the invoice's line (bill's mmed) when the invoice is brought back by its number
+    ' and saved again (the edit took that cost from the discount column, 0).
+    <Fact>
+    Public Sub AnEditedPurchaseInvoiceKeepsTheCostOfItsSecondUnit()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        For Each u In {"قطعة ب26", "علبة ب26"}
+            If Rows("select * from unites where uname = '" & u & "'").Count = 0 Then
+                Call New Form194().insert_record001("unites", CStr(Rows("select * from unites").Count + 1), u, u, ProgramFixture.User, "", "", "")
+            End If
+        Next
+        If Rows("select * from treetable1 where mnumber = 'B26U1'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = "B26U1" : d.TextBox18.Text = "علب شراء ب26" : d.TextBox6.Text = "3"
+                            d.ComboBox7.Text = acc(0)
+                            d.ComboBox1.Text = "قطعة ب26" : d.ComboBox3.Text = "علبة ب26" : d.TextBox14.Text = "12"
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Dim item = CStr(Rows("select * from treetable1 where mnumber = 'B26U1'").Single()("mcom"))
+        Dim was = {bas10, bas42}
+        bas10 = "0"
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        Try
+            WithScreens(Sub(boxes)
+                            Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                            Edit(p.DataGridView1, "Column1", "B26U1")
+                            Edit(p.DataGridView1, "Column3", "2")
+                            Edit(p.DataGridView1, "Column4", "علبة ب26")
+                            Edit(p.DataGridView1, "Column7", "24")
+                            p.ComboBox7.Text = acc(0) : p.ComboBox4.Text = acc(2)
+                            p.ToolStripButton2.PerformClick()
+                            p.ToolStripTextBox1.Text = CStr(Val(Rows("select * from bill where material = '" & item & "'").Last()("bnumber")))
+                            Raise(p.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                            p.ToolStripButton2.PerformClick()
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas42 = was(1)
+        End Try
+        Assert.Equal({"2"}, Rows("select * from bill where material = '" & item & "'").Select(Function(r) CStr(Val(CStr(r("mmed"))))).ToArray())
+    End Sub
+
     ' Invoices > purchase invoice (Form115): a name typed in part, found by the item's search words (trem2), gives
     ' the line the item's VAT kind (Column24, which the tax total reads), as an item found by its whole name does.
     <Fact>
