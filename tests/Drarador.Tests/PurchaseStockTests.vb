@@ -267,6 +267,36 @@ Public Class PurchaseStockTests
         Assert.Equal({"2"}, Rows("select * from bill where material = '" & item & "'").Select(Function(r) CStr(Val(CStr(r("mmed"))))).ToArray())
     End Sub
 
+    ' Invoices > purchase invoice (Form115): leaving the number box of a new invoice on its number (no invoice has it
+    ' yet) sets up the blank invoice without an error; the load read the journal of a bill row the screen had not
+    ' loaded (none on a screen just opened).
+    <Fact>
+    Public Sub LeavingTheNumberOfANewPurchaseInvoiceGivesNoError()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        NewItem(f, "B26P1", "قلم شراء ب26")
+        Dim was = {bas10, bas42}
+        bas10 = "0"
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        Try
+            WithScreens(Sub(boxes)
+                            If Rows("select * from bill").Count = 0 Then
+                                Dim first = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                                Edit(first.DataGridView1, "Column1", "B26P1") : Edit(first.DataGridView1, "Column3", "1") : Edit(first.DataGridView1, "Column7", "2")
+                                first.ComboBox7.Text = acc(0) : first.ComboBox4.Text = acc(2)
+                                first.ToolStripButton2.PerformClick()
+                                first.Close()
+                            End If
+                            Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                            boxes.Texts.Clear()
+                            Raise(p.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                            Assert.Empty(boxes.Texts)
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas42 = was(1)
+        End Try
+    End Sub
+
     ' Invoices > purchase invoice (Form115): a name typed in part, found by the item's search words (trem2), gives
     ' the line the item's VAT kind (Column24, which the tax total reads), as an item found by its whole name does.
     <Fact>
