@@ -20,7 +20,7 @@ Partial Public Class Form143
             ' dao is set to 1 only around the focus move at the end, so the Leave raised by that
             ' move skips this whole body instead of loading the invoice again.
             If dao = 0 Then
-                ' Every Exit Sub below still runs the Finally block, so the wait cursor is always
+                ' The Exit Sub below still runs the Finally block, so the wait cursor is always
                 ' put back.
                 Me.Cursor = Cursors.WaitCursor
                 ' Val gives 0 for blank or non-numeric text, so such input and any number below 1
@@ -52,13 +52,13 @@ Partial Public Class Form143
                         ' If the number is not found at all, no redirect happens, and the number
                         ' is later treated as a new blank invoice.
                         If user_name <> data_row19.Item("bname") Then
-                            ' Both queries sort ascending and the last row is taken. btm = 1 lands
-                            ' on the user's nearest lower number, and btm = 2 on the user's
-                            ' highest number above it. Only invoices with brank <= urank count.
+                            ' btm = 1 sorts ascending and btm = 2 descending, and the last row is
+                            ' taken, so btm = 1 lands on the user's nearest lower number and btm = 2
+                            ' on the nearest higher one. Only invoices with brank <= urank count.
                             If btm = 1 Then
                                 strSQL20 = "select * from billt where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                             ElseIf btm = 2 Then
-                                strSQL20 = "select * from billt where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                                strSQL20 = "select * from billt where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
                             End If
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
                             data_adapter20.SelectCommand.Parameters.AddWithValue("@bname", user_name & "")
@@ -73,10 +73,9 @@ Partial Public Class Form143
                             Else
                                 ' now_number_bill is not updated until after this check, so it
                                 ' still holds the previously shown invoice, and the box is put
-                                ' back to it.
+                                ' back to it; that invoice is then loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -107,7 +106,6 @@ Partial Public Class Form143
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
