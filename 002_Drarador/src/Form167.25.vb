@@ -37,14 +37,13 @@ Partial Public Class Form167
                         ' invoice.
                         If user_name <> data_row19("bname") Then
                             If btm = 1 Then
-                                ' Both queries sort ascending and the last row is taken, so the
-                                ' result is the largest qualifying bnumber. For btm = 1 that is
-                                ' the user's nearest invoice below; for btm = 2 it is the user's
-                                ' highest invoice above.
+                                ' btm = 1 sorts ascending and btm = 2 descending, and the last row
+                                ' is taken. For btm = 1 that is the user's nearest invoice below;
+                                ' for btm = 2 it is the user's nearest invoice above.
                                 strSQL20 = "select * from billt1 where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                             Else
                                 If btm = 2 Then
-                                    strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                                    strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
                                 End If
                             End If
                             data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
@@ -60,11 +59,10 @@ Partial Public Class Form167
                                 ToolStripTextBox1.Text = Val(data_row20("bnumber"))
                             Else
                                 ' With no permitted invoice, the box and invoice_id1 go back to
-                                ' the current number and nothing is loaded.
+                                ' the current number, which is then loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", +MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
                                 invoice_id1 = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -96,7 +94,6 @@ Partial Public Class Form167
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", +MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
