@@ -55,7 +55,7 @@ Partial Public Class Form176
 
                             ElseIf btm = "2" Then
                                 strSQL20 = "select * from bill3 where bname = @user_name " _
-                                   & "and bnumber > @dd and brank <= @urank order by bnumber"
+                                   & "and bnumber > @dd and brank <= @urank order by bnumber desc"
                             End If
 
 
@@ -66,18 +66,18 @@ Partial Public Class Form176
                             data_set20 = New DataSet
                             data_adapter20.Fill(data_set20)
                             kk20 = data_set20.Tables(0).Rows.Count - 1
-                            ' With the ascending order, the last row has the highest matching
-                            ' number. Example: dd = 50 and own invoices 10, 20, 40 gives 40. Own
-                            ' invoices 60, 70 with btm "2" gives 70.
+                            ' The order is ascending for btm "1" and descending for btm "2", so
+                            ' the last row is the nearest matching number. Example: dd = 50 and
+                            ' own invoices 10, 20, 40 gives 40. Own invoices 60, 70 with btm "2"
+                            ' gives 60.
                             If kk20 >= 0 Then
                                 data_row20 = data_set20.Tables(0).Rows(kk20)
                                 ToolStripTextBox1.Text = Val(data_row20("bnumber"))
                             Else
-                                ' No permitted invoice: the number is restored and nothing is
-                                ' loaded. The grid was already cleared above.
+                                ' No permitted invoice: the number is restored and, as the grid
+                                ' was already cleared above, that invoice is loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
 
@@ -112,7 +112,6 @@ Partial Public Class Form176
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
 
                         End If
