@@ -85,14 +85,11 @@ Partial Public Class Form103
                                 invoice_id1 = Val(data_row20.Item("bnumber"))
                                 ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
                             Else
-                                ' Exit Sub here still runs Finally, so the cursor is reset.
-                                ' The grid was already cleared above, so the form keeps its
-                                ' current header with no lines, and the TextBox46 and QR
-                                ' refresh at the end is skipped.
+                                ' The grid was already cleared above, so the invoice shown
+                                ' before is loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
                                 invoice_id1 = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -138,7 +135,6 @@ Partial Public Class Form103
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
