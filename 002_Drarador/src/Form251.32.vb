@@ -75,11 +75,9 @@ Partial Public Class Form251
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ' With no own invoice to show, the box goes back to the current
-                                ' number and the method ends. Finally still restores the cursor,
-                                ' but the QR and TextBox46 steps at the end are skipped.
+                                ' number, which is then loaded again below.
                                 ToolStripTextBox1.Text = now_number_bill
                                 invoice_id1 = now_number_bill
-                                Exit Sub
                             End If
 
                         End If
@@ -129,7 +127,6 @@ Partial Public Class Form251
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
 
                             End If
 
