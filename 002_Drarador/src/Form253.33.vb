@@ -82,12 +82,10 @@ Partial Public Class form253
                                 ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
                             Else
                                 ' No invoice qualifies. The number falls back to now_number_bill,
-                                ' and the load stops here. The Finally block still restores the
-                                ' cursor.
+                                ' which is then loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
                                 invoice_id1 = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -133,7 +131,6 @@ Partial Public Class form253
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
