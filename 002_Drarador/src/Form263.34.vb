@@ -79,11 +79,10 @@ Partial Public Class Form263
                                 ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
                             Else
                                 ' Tells the user they have no invoices of their own. The box goes
-                                ' back to now_number_bill and nothing else is loaded.
+                                ' back to now_number_bill, which is then loaded again below.
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", vbInformation + vbOKOnly + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
                                 invoice_id1 = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
@@ -126,7 +125,6 @@ Partial Public Class Form263
                             Else
                                 MsgBox("عذراً لا يوجد فواتير خاصة بك", vbInformation + vbOKOnly + MsgBoxStyle.MsgBoxRight, "تنبيه")
                                 ToolStripTextBox1.Text = now_number_bill
-                                Exit Sub
                             End If
                         End If
                     End If
