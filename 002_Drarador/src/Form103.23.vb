@@ -122,6 +122,7 @@ Partial Public Class Form103
                             mt = "0"
                         End If
 
+                        mt = mt * CDec(data_row12.Item("sub1"))
                         a1 = mt + ((mt * data_row12.Item("trem12")) / 100)
                         a2 = mt + ((mt * data_row12.Item("trem13")) / 100)
                         a3 = mt + ((mt * data_row12.Item("trem14")) / 100)
@@ -171,6 +172,7 @@ Partial Public Class Form103
                             mt = "0"
                         End If
 
+                        mt = mt * CDec(data_row12.Item("sub2"))
                         a1 = mt + ((mt * data_row12.Item("trem18")) / 100)
                         a2 = mt + ((mt * data_row12.Item("trem19")) / 100)
                         a3 = mt + ((mt * data_row12.Item("trem20")) / 100)
