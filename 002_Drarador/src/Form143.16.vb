@@ -106,6 +106,7 @@ Partial Public Class Form143
                             med = Decimal.Zero
                         End If
 
+                        med = med * CDec(data_row12.Item("sub1"))
                         pric1 = med + ((med * data_row12.Item("trem12")) / 100)
                         pric2 = med + ((med * data_row12.Item("trem13")) / 100)
                         pric3 = med + ((med * data_row12.Item("trem14")) / 100)
@@ -156,6 +157,7 @@ Partial Public Class Form143
                             med = Decimal.Zero
                         End If
 
+                        med = med * CDec(data_row12.Item("sub2"))
                         pric1 = med + ((med * data_row12.Item("trem18")) / 100)
                         pric2 = med + ((med * data_row12.Item("trem19")) / 100)
                         pric3 = med + ((med * data_row12.Item("trem20")) / 100)
