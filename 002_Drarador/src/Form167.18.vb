@@ -96,6 +96,7 @@ Partial Public Class Form167
                             zzz = 0
                         End If
                         '++++++++++++++++++++++++++++++++++++++++++
+                        zzz = zzz * CDec(data_row12("sub1"))
                         p1 = zzz + ((zzz * data_row12("trem12")) / 100)
                         p2 = zzz + ((zzz * data_row12("trem13")) / 100)
                         p3 = zzz + ((zzz * data_row12("trem14")) / 100)
@@ -137,6 +138,7 @@ Partial Public Class Form167
                             zzz = 0
                         End If
                         '++++++++++++++++++++++++++++++++++++++++++
+                        zzz = zzz * CDec(data_row12("sub2"))
                         p1 = zzz + ((zzz * data_row12("trem18")) / 100)
                         p2 = zzz + ((zzz * data_row12("trem19")) / 100)
                         p3 = zzz + ((zzz * data_row12("trem20")) / 100)
