@@ -139,6 +139,7 @@ Partial Public Class Form176
                             meet10 = "0"
                         End If
 
+                        meet10 = meet10 * CDec(data_row12("sub1"))
                         bu1 = meet10 + ((meet10 * data_row12("trem12")) / 100)
                         bu2 = meet10 + ((meet10 * data_row12("trem13")) / 100)
                         bu3 = meet10 + ((meet10 * data_row12("trem14")) / 100)
@@ -196,6 +197,7 @@ Partial Public Class Form176
                             meet10 = "0"
                         End If
 
+                        meet10 = meet10 * CDec(data_row12("sub2"))
                         bu1 = meet10 + ((meet10 * data_row12("trem18")) / 100)
                         bu2 = meet10 + ((meet10 * data_row12("trem19")) / 100)
                         bu3 = meet10 + ((meet10 * data_row12("trem20")) / 100)
