@@ -105,6 +105,7 @@ Partial Public Class Form251
                         Else
                             td = "0"
                         End If
+                        td = td * CDec(data_row12("sub1"))
                         p1 = td + (td * data_row12("trem12")) / 100
                         p2 = td + (td * data_row12("trem13")) / 100
                         p3 = td + (td * data_row12("trem14")) / 100
@@ -153,6 +154,7 @@ Partial Public Class Form251
                         Else
                             td = "0"
                         End If
+                        td = td * CDec(data_row12("sub2"))
                         p1 = td + (td * data_row12("trem18")) / 100
                         p2 = td + (td * data_row12("trem19")) / 100
                         p3 = td + (td * data_row12("trem20")) / 100
