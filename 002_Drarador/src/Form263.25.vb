@@ -95,6 +95,7 @@ Partial Public Class Form263
                         Else
                             t1 = "0"
                         End If
+                        t1 = t1 * CDec(data_row12("sub1"))
                         p1 = t1 + ((t1 * data_row12("trem12")) / 100) : p2 = t1 + ((t1 * data_row12("trem13")) / 100) : p3 = t1 + ((t1 * data_row12("trem14")) / 100)
                         p4 = t1 + ((t1 * data_row12("trem15")) / 100) : p5 = t1 + ((t1 * data_row12("trem16")) / 100) : p6 = t1 + ((t1 * data_row12("trem17")) / 100)
                     End If
@@ -127,6 +128,7 @@ Partial Public Class Form263
                         Else
                             t1 = "0"
                         End If
+                        t1 = t1 * CDec(data_row12("sub2"))
                         p1 = t1 + ((t1 * data_row12("trem18")) / 100) : p2 = t1 + ((t1 * data_row12("trem19")) / 100) : p3 = t1 + ((t1 * data_row12("trem20")) / 100)
                         p4 = t1 + ((t1 * data_row12("trem21")) / 100) : p5 = t1 + ((t1 * data_row12("trem22")) / 100) : p6 = t1 + ((t1 * data_row12("trem23")) / 100)
                     End If
