@@ -346,6 +346,7 @@ Partial Public Class Form74
                             mmed = 0
                         End If
 
+                        mmed = mmed * CDec(data_row12.Item("sub1"))
                         pro1 = mmed + ((mmed * data_row12.Item("trem12")) / 100)
                         pro2 = mmed + ((mmed * data_row12.Item("trem13")) / 100)
                         pro3 = mmed + ((mmed * data_row12.Item("trem14")) / 100)
@@ -396,6 +397,7 @@ Partial Public Class Form74
                             mmed = 0
                         End If
 
+                        mmed = mmed * CDec(data_row12.Item("sub2"))
                         pro1 = mmed + ((mmed * data_row12.Item("trem18")) / 100)
                         pro2 = mmed + ((mmed * data_row12.Item("trem19")) / 100)
                         pro3 = mmed + ((mmed * data_row12.Item("trem20")) / 100)
