@@ -362,8 +362,9 @@ Partial Public Class Form167
                 d_price = "0"
             End If
         Catch ex As Exception
-            ' Any failure is only reported. Outputs already set before the error keep their
-            ' values.
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item. The
+            ' other fields keep what was set before the failure.
+            d_price = 0
             MsgBox(ex.Message, vbExclamation + vbOKOnly, "DorroRio - A2187")
             Exit Sub
         End Try
