@@ -279,8 +279,9 @@ Partial Public Class Form176
                 d_price = "0"
             End If
         Catch ex As Exception
-            ' Any failure ends here with only a message. The fields keep whatever was assigned
-            ' before the failure.
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item. The
+            ' other fields keep what was set before the failure.
+            d_price = 0
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2187")
         End Try
     End Sub
