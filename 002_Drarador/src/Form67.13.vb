@@ -371,6 +371,8 @@ Partial Public Class Form67
 
 
         Catch ex As Exception
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2187")
         End Try
 
