@@ -516,8 +516,9 @@ Partial Public Class Form103
             End If
 
         Catch ex As Exception
-            ' Any failure shows a message and keeps whatever globals were already set in this
-            ' call.
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item. The
+            ' other fields keep what was set before the failure.
+            d_price = 0
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2187")
 
         End Try
