@@ -404,6 +404,8 @@ Partial Public Class Form251
 
             End If
         Catch ex As Exception
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2187")
         End Try
     End Sub
