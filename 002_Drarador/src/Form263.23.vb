@@ -431,8 +431,9 @@ Partial Public Class Form263
             End If
 
         Catch ex As Exception
-            ' Any failure, including a bad row index or a non-numeric rate, ends up here. Fields
-            ' set before the failure keep their values.
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item. The
+            ' other fields keep what was set before the failure.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2187")
         End Try
 
