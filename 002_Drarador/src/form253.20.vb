@@ -444,8 +444,9 @@ Partial Public Class form253
             End If 'end If t5 = Nothing
 
         Catch ex As Exception
-            ' Any failure shows the message and returns, so fields set before the failure keep
-            ' their new values.
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item. The
+            ' other fields keep what was set before the failure.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2187")
         End Try
     End Sub 'enddGet_price_un
