@@ -454,7 +454,7 @@ Partial Public Class Form177
 
     ''' <summary>
     ''' Sets d_price for the product named t1 with code t4; t2 chooses average cost or last
-    ''' purchase. If an error occurs it is shown and d_price keeps its earlier value.
+    ''' purchase. If an error occurs it is shown and d_price is set to 0.
     ''' </summary>
     Public Sub Get_price_un(t1 As String, t2 As String, t3 As String, t4 As String)
 
@@ -524,6 +524,8 @@ Partial Public Class Form177
                 d_price = "0"
             End If
         Catch ex As Exception
+            ' Any failure shows a message and leaves d_price at 0, as for an unpriced item.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Drarador Soft - A5446")
         End Try
 
