@@ -173,8 +173,8 @@ Partial Public Class Form12
                         DataGrid1.DataSource = data_set100.Tables(0)
 
                         Label115.Visible = False : Label116.Visible = False
-                        Label14.Enabled = True : Label15.Enabled = True : MenuItem4.Enabled = True
-                        Label44.Enabled = True
+                        Label14.Enabled = (urebuyd <> 0) : Label15.Enabled = (urebuyu <> 0) : MenuItem4.Enabled = (urebuyu <> 0)
+                        Label44.Enabled = (urebuyp <> 0)
                         ' After the loop, data_row19 is the last line row. All header fields below
                         ' come from that row.
                         now_orderz = data_row19("orderz")
