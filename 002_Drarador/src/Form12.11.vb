@@ -14,7 +14,7 @@ Partial Public Class Form12
     ' Holds retrieved data.
 
     ''' <summary>
-    ''' Opens invoice number 1 in the form. Every exit path except the early return restores the
+    ''' Opens invoice number 1 in the form. Its returns, the early one included, restore the
     ''' default cursor.
     ''' </summary>
     Sub cd()
@@ -23,6 +23,7 @@ Partial Public Class Form12
         ' action to 2 and returns without querying again.
         If xxxl = 1 And k = h + 1 And lin > -1 Then
             action = 2
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         xxxl = 1 : first = 1
