@@ -285,6 +285,7 @@ Partial Public Class Form12
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A1755")
+            Throw
         Finally
 
             oCmd.Connection.Close()
