@@ -171,6 +171,34 @@ Public Class FormEventsATests
         ForgetAccount("مورد المرتجع  -9951")
     End Sub
 
+    ' Form12 on a new bill, with what its load asks for: a store, and the return, discount and transport accounts
+    ' (m_rebuy, m_fdis_r, m_tran_rb; the test puts them back).
+    Private Function OpenForm12() As Form12
+        program.MainForm()
+        If Rows("select * from stores1 where sname = @p0", "مستودع المرتجعات").Count = 0 Then AddItemOrStore(Nothing, "مستودع المرتجعات")
+        If Rows("select * from treetable where anumber = @p0", "9302").Count = 0 Then AddAccount("مرتجع المشتريات", "9302", 3)
+        m_rebuy = "مرتجع المشتريات  -9302" : m_fdis_r = m_rebuy : m_tran_rb = m_rebuy
+        Return Show(Of Form12)()
+    End Function
+
+    ' Form12 (opened by no caller) with the divisor discount (RadioButton4): a line with no discount takes none off,
+    ' and the bill's totals are worked out (a zero divisor made them fail).
+    <Fact>
+    Public Sub Form12_DivisorDiscount_ALineWithoutDiscountKeepsTheTotals()
+        Dim saved = {m_rebuy, m_fdis_r, m_tran_rb}
+        Try
+            Dim f12 = OpenForm12()
+            f12.RadioButton1.Checked = True
+            f12.DataGrid1.Item(0, 0) = "قلم" : f12.DataGrid1.Item(0, 1) = 2 : f12.DataGrid1.Item(0, 3) = 50
+            f12.RadioButton4.Checked = True
+            Application.DoEvents()
+            Assert.Equal(100.0, Val(f12.Label22.Text))
+            Assert.Equal(100.0, Val(f12.Label24.Text))
+        Finally
+            m_rebuy = saved(0) : m_fdis_r = saved(1) : m_tran_rb = saved(2)
+        End Try
+    End Sub
+
     ' Form62 saves an item card; Form80 (opening stock), while the invoice options (Form72) show its item-code column
     ' and take the first input language (a new company's user has neither), fills a line typed with the item's code; an
     ' item added from the picker (Button1) keeps the quantity typed on its line before (read at index 2).
