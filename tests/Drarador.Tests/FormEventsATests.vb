@@ -199,6 +199,34 @@ Public Class FormEventsATests
         End Try
     End Sub
 
+    ' Form12: the supplier (an account made with RadioButton7) chosen in TextBox2 shows his balance in Label29 with its
+    ' fractions (the entries were summed as whole numbers). His entries are the ones Form12's save writes
+    ' (insert_record1): 100.25 owed, 40.5 paid.
+    <Fact>
+    Public Sub Form12_TheSuppliersBalanceKeepsItsFractions()
+        Dim saved = {m_rebuy, m_fdis_r, m_tran_rb}
+        Try
+            Dim f12 = OpenForm12()
+            Dim a = Open(Of Form113)("ButtonItem0201")
+            a.RadioButton7.Checked = True
+            a.TextBox1.Text = "9303" : a.TextBox2.Text = "مورد الكسور" : a.TextBox3.Text = "" : a.ComboBox1.SelectedIndex = 0
+            a.ToolStripButton2.PerformClick()
+            a.Close()
+            Dim supplier = "مورد الكسور  -9303"
+            Dim table = Modify_table(Modify_table(Modify_table(supplier)))
+            f12.insert_record1(table, "100.25", "0", supplier, "", "2026/01/01", "1", "مرتجع شراء آجل", "", "0", "1", "0", "", "0", "",
+                               "0", "0", bas42, "1", "", "i7", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            f12.insert_record1(table, "0", "40.5", supplier, "", "2026/01/01", "2", "مرتجع شراء آجل", "", "0", "2", "0", "", "0", "",
+                               "0", "0", bas42, "1", "", "i7", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            f12.TextBox2.Text = supplier
+            GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f12.TextBox2, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal(59.75, Val(f12.Label29.Text))
+        Finally
+            m_rebuy = saved(0) : m_fdis_r = saved(1) : m_tran_rb = saved(2)
+        End Try
+    End Sub
+
     ' Form62 saves an item card; Form80 (opening stock), while the invoice options (Form72) show its item-code column
     ' and take the first input language (a new company's user has neither), fills a line typed with the item's code; an
     ' item added from the picker (Button1) keeps the quantity typed on its line before (read at index 2).
