@@ -225,7 +225,7 @@ Partial Public Class Form143
             If kk20 < 0 Then
                 ' The row that sorts last by mklfa4 supplies the current highest code. Only rows
                 ' with mklfa3 = '1' count here.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -240,13 +240,12 @@ Partial Public Class Form143
                     gety = 1
                 End If
                 ' gety is a string compared with numbers, so it is converted to a number first.
-                ' For example, 7 gives "007", 42 gives "042" and 123 gives "123". Above 999 no
-                ' branch runs, so gety1 stays Nothing and is stored as an empty string.
+                ' For example, 7 gives "007", 42 gives "042", and 123 or 1000 stays as it is.
                 If gety <= 9 Then
                     gety1 = "00" & gety
                 ElseIf gety <= 99 Then
                     gety1 = "0" & gety
-                ElseIf gety <= 999 Then
+                Else
                     gety1 = gety
                 End If
                 ' Values follow mklfa's column order: the numeric code, the entry text, 1, the
