@@ -234,9 +234,9 @@ Partial Public Class Form176
             ' A match means the entry already exists and nothing is changed.
             If kk20 >= 0 Then
             Else
-                ' The last row in mklfa4 order supplies the previous code. The zero-padded form
-                ' stored by this method keeps text order equal to numeric order up to 999.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                ' The last row in order of mklfa4's length, then mklfa4, supplies the previous
+                ' code, so "1000" sorts after "999".
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -250,13 +250,13 @@ Partial Public Class Form176
                     No_v1 = "1"
                 End If
                 ' No_v1 is a string, and VB converts it to a number for these comparisons. For
-                ' example, "7" becomes "007", "42" becomes "042" and "123" stays as it is. Above
-                ' 999 no branch runs, so No_v2 stays Nothing and is stored as an empty string.
+                ' example, "7" becomes "007", "42" becomes "042", and "123" or "1000" stays as
+                ' it is.
                 If No_v1 <= 9 Then
                     No_v2 = "00" & No_v1
                 ElseIf No_v1 <= 99 Then
                     No_v2 = "0" & No_v1
-                ElseIf No_v1 <= 999 Then
+                Else
                     No_v2 = No_v1
                 End If
                 ' No_v1 is converted to Integer for the first value. The name fills the second and
