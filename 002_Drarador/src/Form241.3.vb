@@ -476,7 +476,7 @@ Partial Public Class Form241
 
                 ' The next code is mklfa1 + 1 from the row with the highest mklfa4 among mklfa3 =
                 ' '1'. With no such rows it is 1.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -490,12 +490,12 @@ Partial Public Class Form241
                 End If
 
                 ' Pads the code to three characters: 7 gives "007", 42 gives "042", 123 stays
-                ' "123". Above 999, tt3 stays Nothing, and Insert_record101 stores it as "".
+                ' "123" and 1000 stays "1000".
                 If tt2 <= 9 Then
                     tt3 = "00" & tt2
                 ElseIf (tt2 <= 99) Then
                     tt3 = "0" & tt2
-                ElseIf (tt2 <= 999) Then
+                Else
                     tt3 = tt2
                 End If
                 ' The name fills several columns. The next-to-last value joins code and name
