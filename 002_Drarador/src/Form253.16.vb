@@ -226,7 +226,7 @@ Partial Public Class form253
 
                 ' The last row after ordering by mklfa4 is the one whose mklfa1 is raised by one.
                 ' For example, if that row's mklfa1 is 41, the new number is 42.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet()
                 data_adapter1.Fill(data_set1)
@@ -239,13 +239,12 @@ Partial Public Class form253
                     value11 = "1"
                 End If
                 ' value11 is a string here and is compared as a number. 7 gives "007", 42 gives
-                ' "042", 123 stays "123". Above 999 no branch matches, so qpass stays Nothing and
-                ' Sql_values stores it as "".
+                ' "042", 123 stays "123" and 1000 stays "1000".
                 If value11 <= 9 Then
                     qpass = "00" & value11
                 ElseIf value11 <= 99 Then
                     qpass = "0" & value11
-                ElseIf value11 <= 999 Then
+                Else
                     qpass = value11
                 End If
                 ' value11 is converted to Integer for t1. The name goes in as the second and tenth
