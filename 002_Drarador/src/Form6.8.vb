@@ -60,7 +60,7 @@ Partial Public Class Form6
             If kk20 < 0 Then
                 ' The new code is mklfa1 of the last row, ordered by mklfa4, plus one. It is 1
                 ' when no row has mklfa3 = '1'.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New System.Data.DataSet
                 data_adapter1.Fill(data_set1)
@@ -76,7 +76,7 @@ Partial Public Class Form6
                     cod2 = "00" & cod
                 ElseIf cod <= 99 Then
                     cod2 = "0" & cod
-                ElseIf cod <= 999 Then
+                Else
                     cod2 = cod
                 End If
                 ' Positional values for the mklfa columns; the name a1 goes in twice, and the sub
