@@ -336,7 +336,7 @@ Partial Public Class Form74
             If kk20 < 0 Then
                 ' The new id is the mklfa1 of the last row in mklfa4 order, plus one. That is the
                 ' highest id only if mklfa4 grows with mklfa1. With no rows the id starts at 1.
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -349,13 +349,13 @@ Partial Public Class Form74
 
                 End If
 
-                ' Pads the id to three digits: 7 gives "007", 42 gives "042", 512 stays "512".
-                ' Above 999 mklfa22 stays Nothing and is stored as an empty string.
+                ' Pads the id to three digits: 7 gives "007", 42 gives "042", 512 stays "512"
+                ' and 1000 stays "1000".
                 If mklfa1 <= 9 Then
                     mklfa22 = "00" & mklfa1
                 ElseIf mklfa1 <= 99 Then
                     mklfa22 = "0" & mklfa1
-                ElseIf mklfa1 <= 999 Then
+                Else
                     mklfa22 = mklfa1
                 End If
                 Call insert_record101("mklfa", mklfa1, mklfa0, 1, mklfa22, 0, "", 1, 1, "", "")
