@@ -262,7 +262,7 @@ Partial Public Class Form80
             kk20 = data_set20.Tables(0).Rows.Count - 1
             ' A new mklfa row is inserted only when no row with mklfa8 = 1 has this name.
             If kk20 < 0 Then
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -275,13 +275,13 @@ Partial Public Class Form80
                 Else
                     m1 = 1
                 End If
-                ' The number is padded to three digits, so 7 gives "007" and 42 gives "042". Above
-                ' 999, m2 stays Nothing, which Insert_record101 stores as an empty string.
+                ' The number is padded to three digits, so 7 gives "007" and 42 gives "042"; 1000
+                ' stays "1000".
                 If m1 <= 9 Then
                     m2 = "00" & m1
                 ElseIf m1 <= 99 Then
                     m2 = "0" & m1
-                ElseIf m1 <= 999 Then
+                Else
                     m2 = m1
                 End If
 
