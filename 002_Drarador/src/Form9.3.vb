@@ -276,9 +276,9 @@ Partial Public Class Form9
             data_adapter20.Fill(data_set20)
             kk20 = data_set20.Tables(0).Rows.Count - 1
             If kk20 < 0 Then
-                ' mklfa4 is zero-padded text, so ordering by it also orders by number: "010" sorts
-                ' after "009".
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                ' mklfa4 is zero-padded text, so ordering by its length and then by it also orders
+                ' by number: "010" sorts after "009", and "1000" after "999".
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -292,14 +292,14 @@ Partial Public Class Form9
                     number = 1
                 End If
 
-                ' Pads the number to three digits, so 5 becomes "005" and 42 becomes "042". Above
-                ' 999, n is left Nothing and insert_record101 stores it as an empty string.
+                ' Pads the number to three digits, so 5 becomes "005" and 42 becomes "042"; 1000
+                ' stays "1000".
                 If number <= 9 Then
                     n = "00" + number
                 ElseIf number <= 99 Then
                     n = "0" + number
 
-                ElseIf number <= 999 Then
+                Else
                     n = number
                 End If
 
