@@ -108,7 +108,7 @@ Partial Public Class Form90
             data_adapter20.Fill(data_set20)
             kk20 = data_set20.Tables(0).Rows.Count - 1
             If kk20 < 0 Then
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New DataSet()
                 data_adapter1.Fill(data_set1)
@@ -122,13 +122,13 @@ Partial Public Class Form90
                 Else
                     qi = 1
                 End If
-                ' qi is text, so VB converts it for these numeric comparisons. Above 999, nn3
-                ' stays Nothing and is inserted as "".
+                ' qi is text, so VB converts it for these numeric comparisons. From 1000 up, nn3
+                ' is qi as it is.
                 If qi <= 9 Then
                     nn3 = "00" & qi
                 ElseIf qi <= 99 Then
                     nn3 = "0" & qi
-                ElseIf qi <= 999 Then
+                Else
                     nn3 = qi
                 End If
                 ' The values are positional, so the argument order must follow the mklfa column
