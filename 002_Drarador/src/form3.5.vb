@@ -562,7 +562,7 @@ Partial Public Class Form3
                 Dim mklfa3 As String
                 Dim mklfa4 As String
                 Dim mklfa0 As String
-                strSQL1 = "select * from mklfa where mklfa3 ='1' order by mklfa4"
+                strSQL1 = "select * from mklfa where mklfa3 ='1' order by len(mklfa4), mklfa4"
                 data_adapter1 = New System.Data.SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 data_set1 = New System.Data.DataSet
                 data_adapter1.Fill(data_set1)
@@ -575,14 +575,13 @@ Partial Public Class Form3
                 Else
                     mklfa0 = 1
                 End If
-                ' mklfa4 is mklfa0 padded to three digits: 7 gives "007", 42 gives "042" and 350
-                ' gives "350". Above 999 no branch runs, so mklfa4 stays Nothing and is stored as
-                ' an empty string.
+                ' mklfa4 is mklfa0 padded to three digits: 7 gives "007", 42 gives "042", 350
+                ' gives "350" and 1000 gives "1000".
                 If mklfa0 <= 9 Then
                     mklfa4 = "00" & mklfa0
                 ElseIf mklfa0 <= 99 Then
                     mklfa4 = "0" & mklfa0
-                ElseIf mklfa0 <= 999 Then
+                Else
                     mklfa4 = mklfa0
                 End If
                 insert_record101("mklfa", mklfa0, mklfa2, "1", mklfa4, "0", "", "1", "1", "", "")
