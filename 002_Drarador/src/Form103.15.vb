@@ -273,13 +273,12 @@ Partial Public Class Form103
                 End If
                 ' tp2 is compared as a number and padded to three digits, so 5 gives "005" and 42
                 ' gives "042". Padding keeps text order numeric: "009" sorts before "010", while
-                ' "9" would sort after "10". From 1000 up, tp3 stays Nothing and is inserted as an
-                ' empty string.
+                ' "9" would sort after "10". From 1000 up, tp3 is tp2 as it is.
                 If tp2 <= 9 Then
                     tp3 = "00" & tp2
                 ElseIf tp2 <= 99 Then
                     tp3 = "0" & tp2
-                ElseIf tp2 <= 999 Then
+                Else
                     tp3 = tp2
                 End If
                 ' Twenty positional values for mklfa. The name goes in the second and tenth
