@@ -665,7 +665,7 @@ table_name + " set " + t1 + " = '" + t2 + "'," + t3 + " = '" + t4 + "'," + t5 + 
                     new_no = "00" & max_mklfa
                 ElseIf max_mklfa <= 99 Then
                     new_no = "0" & max_mklfa
-                ElseIf max_mklfa <= 999 Then
+                Else
                     new_no = max_mklfa
                 End If
                 Insert_record101("mklfa", max_mklfa, txt_mklfa, 1, new_no, 0, "", 1, 1, "", txt_mklfa, "", max_mklfa & " " & txt_mklfa & " " & txt_mklfa, _
