@@ -258,14 +258,13 @@ Partial Public Class Form263
                 Else
                     Va2 = "1"
                 End If
-                ' Pads the code to three digits for mklfa4: 7 becomes "007", 42 becomes "042" and
-                ' 123 stays "123". Above 999 no branch matches, Va4 stays Nothing and is stored as
-                ' an empty string.
+                ' Pads the code to three digits for mklfa4: 7 becomes "007", 42 becomes "042", and
+                ' 123 or 1000 stays as it is.
                 If Va2 <= 9 Then
                     Va4 = "00" & Va2
                 ElseIf Va2 <= 99 Then
                     Va4 = "0" & Va2
-                ElseIf Va2 <= 999 Then
+                Else
                     Va4 = Va2
                 End If
                 ' Va2 is converted to Integer here for t1. Values go by position, and the 1 in the
