@@ -7,7 +7,8 @@ Imports System.Reflection
 ' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
 ' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
-' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item.
+' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item. The industrial sales
+' invoice (Form130) saved again.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -293,6 +294,48 @@ Public Class SalesFaultsTests
         Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
         Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
         Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' An industrial sales invoice (Form130) opened by its number, as the account statement opens it, and saved again
+    ' keeps one set of journal (daily) rows.
+    <Fact>
+    Public Sub AnIndustrialInvoiceSavedAgainKeepsOneJournal()
+        Dim inv = Industrial("")
+        Curtain(inv)
+        Tool(inv, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        Dim bill = Tool(inv, "ToolStripTextBox1").Text
+        Dim journal = Function() Rows("select * from daily where daily7 = 'i22' and daily8 = @p0", bill).Count
+        Dim saved = journal()
+        Assert.True(saved > 0, String.Join(" // ", boxes.Texts))
+        kindd2 = Ctl(Of ComboBox)(inv, "ComboBox5").Text
+        Dim again = Industrial(bill)
+        Tool(again, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        Assert.True(saved = journal(), saved & " then " & journal() & ": " & String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' Form130 shown as the account statement shows it, with the invoice number handed over in number ("" for a new one);
+    ' its keyboard option (bas13) on the first input language while it loads, the only one this machine has.
+    Private Function Industrial(bill As String) As Form
+        number = bill
+        Dim keyboard = bas13
+        bas13 = 0
+        Dim inv = Open("Form130", Sub()
+                                      Dim f As New Form130
+                                      f.Show()
+                                  End Sub)
+        bas13 = keyboard
+        Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
+        Return inv
+    End Function
+
+    ' One curtain line of 1 x 1 at 100 on the first row of Form130's grid.
+    Private Shared Sub Curtain(inv As Form)
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        For Each c In {"Column1|B130", "Column2|ستارة ب130", "Column12|1", "Column13|1", "Column21|1", "Column7|100"}
+            g.Rows(0).Cells(c.Split("|"c)(0)).Value = c.Split("|"c)(1)
+        Next
     End Sub
 
     ' An item made in the items directory (Form62) as the constructor makes B34S, unless there; with parts, an assembled
