@@ -8,7 +8,7 @@ Imports System.Reflection
 ' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item. The industrial sales
-' invoice (Form130) saved again.
+' invoice (Form130) saved again and with a mistyped rate.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -313,6 +313,20 @@ Public Class SalesFaultsTests
         Tool(again, "ToolStripButton2").PerformClick()
         Application.DoEvents()
         Assert.True(saved = journal(), saved & " then " & journal() & ": " & String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' An industrial sales invoice (Form130) in another currency with its rate mistyped (3..75) is not saved at all: no
+    ' history or line row is written before the save stops.
+    <Fact>
+    Public Sub AnIndustrialInvoiceWithAMistypedRateWritesNothing()
+        Dim inv = Industrial("")
+        Curtain(inv)
+        Ctl(Of ComboBox)(inv, "ComboBox3").Text = bas42 & " 2"
+        Ctl(Of TextBox)(inv, "TextBox1").Text = "3..75"
+        Dim before = {Rows("select * from history").Count, Rows("select * from drarador36").Count}
+        Tool(inv, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        Assert.Equal(before, {Rows("select * from history").Count, Rows("select * from drarador36").Count})
     End Sub
 
     ' Form130 shown as the account statement shows it, with the invoice number handed over in number ("" for a new one);
