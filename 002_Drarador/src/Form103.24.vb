@@ -396,6 +396,7 @@ Partial Public Class Form103
     Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         Try
             Lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For r = 0 To cr11
                 ' i_kode and i_name are left holding the last row examined, which is what
                 ' ToolStripMenuItem20 looks up.
@@ -444,11 +445,11 @@ Partial Public Class Form103
                         DataGridView1.Rows(0).Selected = False
                     End If
                 End If
-                ' On reaching the last row the view scrolls to the top and mtgg returns to 0. The
-                ' next search therefore starts after row 0.
+                ' On reaching the last row the view scrolls to the top and mtgg returns to -1. The
+                ' next search therefore starts at row 0.
                 If r = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = "0"
-                    mtgg = "0"
+                    mtgg = "-1"
                 End If
 
             Next
