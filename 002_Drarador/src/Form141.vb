@@ -599,7 +599,7 @@ Public Class Form141
                 ' and skips this reset.
                 If IX = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
 
