@@ -145,6 +145,7 @@ Partial Public Class Form143
     Private Sub TextBox5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox5.TextChanged
         Try
             lap_datagridveiw1()
+            DataGridView1.ClearSelection()
 
             ' cr11 is used as the last row index to read, so it must not exceed
             ' DataGridView1.Rows.Count - 1.
@@ -202,10 +203,10 @@ Partial Public Class Form143
                 End If
                 ' This is reached only when no later row matched, because a match leaves the loop
                 ' first. The view goes back to the top and the next press searches again from row
-                ' 1.
+                ' 0.
                 If i = cr11 Then
                     Me.DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
