@@ -51,11 +51,11 @@ Partial Public Class Form153
 
                     ElseIf RadioButton8.Checked = True Then
                     End If
-                    ' When the scan reaches the last row, mtgg goes back to 0 so the next click
+                    ' When the scan reaches the last row, mtgg goes back to -1 so the next click
                     ' searches from the top again.
                     If i = cr11 Then
                         DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                        mtgg = 0
+                        mtgg = -1
                     End If
                 End If
             Next i
