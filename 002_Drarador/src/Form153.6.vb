@@ -432,7 +432,7 @@ Partial Public Class Form153
 
                         DataGridView1.FirstDisplayedScrollingRowIndex = 0
 
-                        mtgg = 0
+                        mtgg = -1
 
 
                     End If
