@@ -144,6 +144,7 @@ Partial Public Class Form16
                 c = TextBox2.Text
             End If
             Call lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             ' The bound is inclusive, so cr11 must be the last valid row index. A larger value
             ' makes DataGridView1.Item throw.
             For p As Integer = 0 To cr11
@@ -256,15 +257,15 @@ Partial Public Class Form16
 
                     End If
                 End If
-                ' When the last row is reached without a match, mtgg goes back to 0 and the grid
+                ' When the last row is reached without a match, mtgg goes back to -1 and the grid
                 ' scrolls to the top, so the next click starts over.
                 If p = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
                 If p = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
