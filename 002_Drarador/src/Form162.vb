@@ -823,7 +823,7 @@ Public Class Form162
                 ' the next search starts over.
                 If m = cr12 Then
                     DataGridView2.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
 
                 End If
             Next
