@@ -294,11 +294,11 @@ Partial Public Class Form165
                     DataGridView2.Rows(n).Selected = False
                 End If
                 ' Reaching the last row without a match scrolls back to the top and resets mtgg to
-                ' 0, so the next click starts again from the top. A match on the last row leaves
+                ' -1, so the next click starts again from the top. A match on the last row leaves
                 ' by Exit For before this check.
                 If n = cr11 Then
                     DataGridView2.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
 
