@@ -151,6 +151,7 @@ Private Sub ToolStripMenuItem20_Click(ByVal sender As Object, ByVal e As EventAr
     Private Sub TextBox5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox5.TextChanged
         Try
             Call lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For i As Integer = 0 To cr11
                 i_kode = DataGridView1.Rows(i).Cells("Column1").Value.ToString
                 i_name = DataGridView1.Rows(i).Cells("Column2").Value.ToString
@@ -203,10 +204,10 @@ Private Sub ToolStripMenuItem20_Click(ByVal sender As Object, ByVal e As EventAr
 
                 End If
                 ' When no later row matches, the grid scrolls back to the top and mtgg is set to
-                ' 0. The next press then searches from row 1.
+                ' -1. The next press then searches from row 0.
                 If i = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
