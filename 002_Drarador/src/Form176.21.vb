@@ -180,6 +180,7 @@ Partial Public Class Form176
     Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
         Try
             Lap_datagridveiw1()
+            DataGridView1.ClearSelection()
 
             For ii As Integer = 0 To cr11
                 ' The search writes each examined row's code into the shared i_kode, so after a
@@ -231,11 +232,11 @@ Partial Public Class Form176
                         DataGridView1.Rows(0).Selected = False
                     End If
                 End If
-                ' When the scan reaches the last row without a hit, mtgg returns to 0 and the grid
+                ' When the scan reaches the last row without a hit, mtgg returns to -1 and the grid
                 ' scrolls to the top, so the next click starts over.
                 If ii = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = "0"
-                    mtgg = "0"
+                    mtgg = "-1"
                 End If
             Next
         Catch ex As Exception
