@@ -384,6 +384,7 @@ Partial Public Class Form177
     Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         Try
             lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For n = 0 To cr11
                 i_kode = DataGridView1.Rows(n).Cells("Column1").Value.ToString()
                 i_name = DataGridView1.Rows(n).Cells("Column2").Value.ToString()
@@ -433,11 +434,10 @@ Partial Public Class Form177
                     End If
                 End If
                 ' The wrap only happens when the last row is reached without a match. mtgg then
-                ' becomes 0, so the next search starts after row 0, and row 0 is only found again
-                ' through TextBox5_TextChanged.
+                ' becomes -1, so the next search starts at row 0.
                 If nn = cr11 Then
                     Me.DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
