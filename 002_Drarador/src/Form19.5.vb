@@ -200,7 +200,7 @@ Partial Public Class Form19
                 ' top and the start point for the next click is reset.
                 If (c = cr11) Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                     Exit For
                 End If
             Next
@@ -213,6 +213,7 @@ Partial Public Class Form19
 
         Try
             lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For c = 0 To cr11
 
                 ' A null cell in columns 1 to 3 throws here and ends the search with a message.
