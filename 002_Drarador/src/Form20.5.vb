@@ -226,7 +226,7 @@ Partial Public Class Form20
                 If n = cr11 Then
                     DataGrid1.UnSelect(DataGrid1.CurrentRowIndex)
                     DataGrid1.CurrentRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
 
                 End If
             Next
