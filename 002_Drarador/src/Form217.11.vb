@@ -9,6 +9,7 @@ Partial Public Class Form217
     Private Sub TextBox5_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
         Try
             lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For idx As Integer = 0 To cr11
                 i_kode = DataGridView1.Rows(idx).Cells("Column1").Value.ToString()
                 i_name = DataGridView1.Rows(idx).Cells("Column2").Value.ToString()
@@ -64,11 +65,10 @@ Partial Public Class Form217
                 End If
 
                 ' When the scan reaches the last row without a match, the grid scrolls to the top
-                ' and mtgg becomes 0. The next click then starts at row 1, because row 0 is not
-                ' greater than 0.
+                ' and mtgg becomes -1. The next click then starts at row 0.
                 If idx = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
 
             Next
