@@ -372,6 +372,7 @@ Partial Public Class Form251
     Private Sub TextBox5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox5.TextChanged
         Try
             Lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             ' Selects the first row whose code, then name, contains the search text; an empty
             ' search matches row 0 because Contains("") is True.
             For t As Integer = "0" To cr11
@@ -424,7 +425,7 @@ Partial Public Class Form251
                 ' from row 0 on the next click.
                 If t = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = "0"
-                    mtgg = "0"
+                    mtgg = "-1"
                 End If
             Next
         Catch ex As Exception
