@@ -324,6 +324,7 @@ Partial Public Class Form263
     Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         Try
             Lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For i6 As Integer = "0" To cr11
                 ' An empty cell makes ToString fail and ends the search with a message. i_kode and
                 ' i_name keep the last row scanned, which the stock-movement menu item then looks
@@ -377,7 +378,7 @@ Partial Public Class Form263
                 ' from the beginning on the next click.
                 If i6 = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = "0"
-                    mtgg = "0"
+                    mtgg = "-1"
                 End If
             Next
         Catch ex As Exception
