@@ -280,7 +280,7 @@ Partial Public Class Form43
                 ' before this point, so no reset happens.
                 If i = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
 
