@@ -135,7 +135,7 @@ Partial Public Class Form66
                 End If
                 If hh1 = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
