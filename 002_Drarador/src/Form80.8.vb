@@ -230,7 +230,7 @@ Partial Public Class Form80
                 ' mtgg is reset, so the next search starts over.
                 If a = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
