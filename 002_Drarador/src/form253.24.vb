@@ -388,6 +388,7 @@ Partial Public Class form253
     Private Sub TextBox5_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox5.TextChanged
         Try
             Lap_datagridveiw1()
+            DataGridView1.ClearSelection()
             For II = 0 To cr11
 
                 i_kode = DataGridView1.Rows(II).Cells("Column1").Value.ToString
@@ -444,7 +445,7 @@ Partial Public Class form253
                 ' next search from index 0.
                 If II = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = "0"
-                    mtgg = "0"
+                    mtgg = "-1"
                 End If
             Next
         Catch ex As Exception
