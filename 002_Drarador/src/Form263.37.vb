@@ -2273,7 +2273,7 @@ Partial Public Class Form263
                 depk = CStr("1")
             Else
                 '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
-                If ComboBox1.Text = "نقدي" And TextBox2.Text.Trim <> "" Then
+                If ComboBox1.Text = "نقدي" And TextBox2.Text.Trim <> "" Or ComboBox1.Text = "Cash" And TextBox2.Text.Trim <> "" Then
                     MsgBox("عذراً لايمكن حفظ فاتورة على دفعتين لزبون معلوم ", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                 ElseIf ComboBox1.Text = "آجل" And TextBox2.Text.Trim <> "" Or ComboBox1.Text = "Credit" And TextBox2.Text.Trim <> "" Then
                     '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
