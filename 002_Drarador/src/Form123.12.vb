@@ -71,9 +71,8 @@ Partial Public Class Form123
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
         ' This reads back the label text just written, so the three lines above must run first.
-        ' Val takes only a period as the decimal point, so a culture that writes a decimal comma
-        ' would cut these totals short.
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        ' CDbl reads these totals back in the current culture, the same one that wrote them.
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     ''' <summary>
@@ -84,84 +83,84 @@ Partial Public Class Form123
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox35_TextChanged(sender As Object, e As EventArgs) Handles TextBox35.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox48_TextChanged(sender As Object, e As EventArgs) Handles TextBox48.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox50_TextChanged(sender As Object, e As EventArgs) Handles TextBox50.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox51_TextChanged(sender As Object, e As EventArgs) Handles TextBox51.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox52_TextChanged(sender As Object, e As EventArgs) Handles TextBox52.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox53_TextChanged(sender As Object, e As EventArgs) Handles TextBox53.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox54_TextChanged(sender As Object, e As EventArgs) Handles TextBox54.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox55_TextChanged(sender As Object, e As EventArgs) Handles TextBox55.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox57_TextChanged(sender As Object, e As EventArgs) Handles TextBox57.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox56_TextChanged(sender As Object, e As EventArgs) Handles TextBox56.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub TextBox58_TextChanged(sender As Object, e As EventArgs) Handles TextBox58.TextChanged
         Label106.Text = Val(TextBox14.Text.Trim()) + Val(Label144.Text)
         Label113.Text = Val(TextBox35.Text.Trim()) + Val(TextBox48.Text.Trim()) + Val(TextBox50.Text.Trim()) + Val(TextBox51.Text.Trim()) + Val(TextBox52.Text.Trim()) + Val(TextBox53.Text.Trim())
         Label115.Text = Val(TextBox54.Text.Trim()) + Val(TextBox55.Text.Trim()) + Val(TextBox57.Text.Trim()) + Val(TextBox56.Text.Trim()) + Val(TextBox58.Text.Trim())
-        Label125.Text = Val(Label106.Text) + Val(Label113.Text) - Val(Label115.Text)
+        Label125.Text = CDbl(Label106.Text) + CDbl(Label113.Text) - CDbl(Label115.Text)
     End Sub
 
     Private Sub ListBox9_DoubleClick(sender As Object, e As EventArgs) Handles ListBox9.DoubleClick
