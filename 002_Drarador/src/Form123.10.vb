@@ -3,7 +3,7 @@ Partial Public Class Form123
 
     ''' <summary>
     ''' Loads one account's movements into DataGridView2 and recomputes the totals and balance
-    ''' labels. A load failure returns silently and leaves the grid and labels as they were.
+    ''' labels. A load failure clears the grid and labels and shows the message.
     ''' </summary>
     Sub datag2(ByVal t1 As String)
         Try
@@ -26,8 +26,11 @@ Partial Public Class Form123
                 kk10 = data_set10.Tables(0).Rows.Count - 1
 
             Catch ex As Exception
-                ' This inner catch returns before the grid is cleared, so the grid still shows the
-                ' previous account.
+                ' If the query fails, the grid and totals are cleared and the message is shown.
+                DataGridView2.Rows.Clear()
+                Label79.Text = "" : Label83.Text = "" : Label78.Text = "" : Label81.Text = ""
+                Label77.Text = "" : Label76.Text = ""
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2970")
                 Exit Sub
             End Try
 
