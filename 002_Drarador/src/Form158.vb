@@ -48,6 +48,7 @@ Public Class Form158
     Dim nnb As Integer
     Dim bba As Integer
     Dim chkk As Integer
+    Dim saved_ok As Boolean
     Dim boi As String
     Dim dtt1 As String
     Dim dtt2 As String
@@ -132,6 +133,7 @@ Public Class Form158
             End If
             ToolStripTextBox1.Text = nnb
             boi = "n"
+            bba = 0
 
             ToolStripLabel4.Text = user_name
             ' The explicit flip_date covers the case where ValueChanged does not fire.
@@ -336,12 +338,13 @@ Public Class Form158
 
 
             ' chkk is 1 for cash and 2 for cheque. Both boxes can end up unchecked, because each
-            ' handler only clears the other. chkk then keeps its previous value, which is 0 before
-            ' the first save in this form instance.
+            ' handler only clears the other. chkk is then 0.
             If CheckBox1.Checked = True Then
                 chkk = 1
             ElseIf CheckBox2.Checked = True Then
                 chkk = 2
+            Else
+                chkk = 0
             End If
 
 
@@ -385,7 +388,9 @@ Public Class Form158
             ' up to the first character that cannot be part of a number. For example, "1500 SR"
             ' gives 1500, "1,500" gives 1, and text with no leading digits gives 0.
             insert_record003("drarador022", nnb, 0, TextBox8.Text.Trim, Val(TextBox2.Text.Trim), Label17.Text, chkk, TextBox1.Text.Trim, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox9.Text.Trim, ComboBox7.Text.Trim, "", "", TextBox4.Text.Trim, dtt2, ComboBox3.Text.Trim, ToolStripLabel4.Text, "", ComboBox8.Text.Trim, ComboBox6.Text.Trim, "2", ComboBox4.Text.Trim, ComboBox5.Text.Trim, Label15.Text, ComboBox10.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            MsgBox("تم حفظ السند بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            If saved_ok Then
+                MsgBox("تم حفظ السند بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3014")
         End Try
@@ -394,6 +399,7 @@ Public Class Form158
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         Dim cmd As New SqlCommand("", oCmd.Connection)
+        saved_ok = False
         Try
             oCmd.Connection.Open()
             ' The values go in by position only. The INSERT has no column list, so argument N
@@ -411,9 +417,9 @@ Public Class Form158
             ' parameters. Every value travels as a parameter.
             cmd.CommandText = "insert into " & table_name & " values ( " & String.Join(",", names) & ")"
             cmd.ExecuteNonQuery()
+            saved_ok = True
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so saave and updatee still go on to show
-            ' their success message.
+            ' Errors are shown here and not rethrown; saave and updatee read saved_ok instead.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3016")
         Finally
             oCmd.Connection.Close()
@@ -425,8 +431,20 @@ Public Class Form158
             ' whole form is inserted again under the same number, so the voucher keeps its number.
             ' The delete and the insert use separate connections, with no transaction joining
             ' them.
+            Dim old_adapter As New SqlDataAdapter("select * from drarador022 where taa01 = @num and taa21 = '2'", CSUD)
+            old_adapter.SelectCommand.Parameters.AddWithValue("@num", CStr(bba))
+            Dim old_set As New DataSet
+            old_adapter.Fill(old_set)
             delet_record4("drarador022", "taa01", CStr(bba), "taa21", "2")
             insert_record003("drarador022", bba, 0, TextBox8.Text.Trim, Val(TextBox2.Text.Trim), Label17.Text, chkk, TextBox1.Text.Trim, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox9.Text.Trim, ComboBox7.Text.Trim, "", "", TextBox4.Text.Trim, dtt2, ComboBox3.Text.Trim, ToolStripLabel4.Text, "", ComboBox8.Text.Trim, ComboBox6.Text.Trim, "2", ComboBox4.Text.Trim, ComboBox5.Text.Trim, Label15.Text, ComboBox10.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            If Not saved_ok Then
+                Dim old_builder As New SqlCommandBuilder(old_adapter)
+                For Each old_row As DataRow In old_set.Tables(0).Rows
+                    old_row.SetAdded()
+                Next
+                old_adapter.Update(old_set)
+                Exit Sub
+            End If
             MsgBox("تم تعديل السند بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3015")
@@ -658,6 +676,7 @@ Public Class Form158
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk4 As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim old_logo As Image = PictureBox1.Image
             ' The stored picture is used only when exactly one row matches. Zero or several
             ' matches fall back to wph.jpg in the folder pp1.
             If kk4 = 0 Then
@@ -666,8 +685,9 @@ Public Class Form158
                 Dim strm As New IO.MemoryStream(img)
                 PictureBox1.Image = Image.FromStream(strm)
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If old_logo IsNot Nothing Then old_logo.Dispose()
             Dim m As New System.IO.MemoryStream()
             ' Saving in the image's own RawFormat keeps the bytes in the format that was loaded.
             PictureBox1.Image.Save(m, PictureBox1.Image.RawFormat)
@@ -679,9 +699,12 @@ Public Class Form158
             strInsert = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             oCmd2 = New SqlCommand(strInsert, conexion)
             oCmd2.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = imagem
-            conexion.Open()
-            oCmd2.ExecuteNonQuery()
-            conexion.Close()
+            Try
+                conexion.Open()
+                oCmd2.ExecuteNonQuery()
+            Finally
+                conexion.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1207")
         End Try
