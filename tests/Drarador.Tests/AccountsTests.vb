@@ -175,6 +175,21 @@ Public Class AccountsTests
         Assert.Contains(texts, Function(t) t.Contains("9251"))
     End Sub
 
+    ' Employees directory (Form123): an employee saved with a reminder ticked, chosen in the tree and saved again,
+    ' keeps the reminder (choosing the employee cleared the box, so the save stored 0).
+    <Fact>
+    Public Sub AnEmployeeSavedAgainKeepsItsReminder()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim d = Employee(f, "9261", "EmReminder")
+                        d.CheckBox4.Checked = True
+                        d.ToolStripButton2.PerformClick()
+                        ChooseEmployee(d, "EmReminder")
+                        d.ToolStripButton2.PerformClick()
+                    End Sub)
+        Assert.Equal("1", CStr(Rows("select * from employee where ename = 'EmReminder'").Single()("taa78")))
+    End Sub
+
     ' Address book (Form138): with no list filter the empty book lists nothing with no message (A3081 came from
     ' selecting a first row that was not there), and saving a card reloads the list with every card (it reran the
     ' duplicate check's query, which names @nn1).
@@ -310,6 +325,35 @@ Public Class AccountsTests
 
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Application.DoEvents()
+    End Sub
+
+    ' The employees directory (Form123) with a department saved and a new employee typed into it, not yet saved.
+    Private Shared Function Employee(f As Form1, code As String, name As String) As Form123
+        Dim d = CType(Opened("Form123", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0203")), Form123)
+        d.TabControl1.SelectedTab = d.TabPage2
+        Application.DoEvents()
+        d.TextBox1.Text = code : d.TextBox2.Text = name & "Dept"
+        d.ToolStripButton2.PerformClick()
+        d.ToolStripButton1.PerformClick()
+        d.TabControl1.SelectedTab = d.TabPage3
+        Application.DoEvents()
+        d.TextBox19.Text = code & "01" : d.TextBox18.Text = name
+        d.ComboBox6.SelectedItem = name & "Dept -" & code
+        Return d
+    End Function
+
+    ' Chooses the employee's node in the tree, as a click on it does.
+    Private Shared Sub ChooseEmployee(d As Form123, name As String)
+        Dim all As New List(Of TreeNode)
+        Dim walk As Action(Of TreeNodeCollection) = Sub(nodes)
+                                                        For Each n As TreeNode In nodes
+                                                            all.Add(n) : walk(n.Nodes)
+                                                        Next
+                                                    End Sub
+        walk(d.TreeView1.Nodes)
+        d.TreeView1.SelectedNode = Nothing
+        d.TreeView1.SelectedNode = all.Single(Function(n) n.Text.StartsWith(name & " -"))
         Application.DoEvents()
     End Sub
 End Class
