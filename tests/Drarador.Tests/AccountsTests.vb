@@ -190,6 +190,25 @@ Public Class AccountsTests
         Assert.Equal("1", CStr(Rows("select * from employee where ename = 'EmReminder'").Single()("taa78")))
     End Sub
 
+    ' Employees directory (Form123): a second raise typed after a click on the empty part of the raises list is
+    ' saved (the click cleared the new-raise mark, so the save updated no row and said it had).
+    <Fact>
+    Public Sub ARaiseTypedAfterAClickOnTheEmptyListIsSaved()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim d = Employee(f, "9262", "EmRaises")
+                        d.ToolStripButton2.PerformClick()
+                        ChooseEmployee(d, "EmRaises")
+                        Raise(d.Label147, "OnClick", EventArgs.Empty)
+                        d.TextBox8.Text = "500"
+                        Raise(d.Label146, "OnClick", EventArgs.Empty)
+                        Raise(d.ListView2, "OnClick", EventArgs.Empty)
+                        d.TextBox8.Text = "700"
+                        Raise(d.Label146, "OnClick", EventArgs.Empty)
+                    End Sub)
+        Assert.Equal(2, Rows("select * from libraa23 where taa02 = '926201'").Count)
+    End Sub
+
     ' Address book (Form138): with no list filter the empty book lists nothing with no message (A3081 came from
     ' selecting a first row that was not there), and saving a card reloads the list with every card (it reran the
     ' duplicate check's query, which names @nn1).
