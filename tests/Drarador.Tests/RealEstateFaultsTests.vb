@@ -40,6 +40,21 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' Delete on a new, empty rent receipt (Form127) deletes nothing (it deleted the receipt shown before New).
+    <Fact>
+    Public Sub DeleteAfterNewLeavesTheReceiptShownBefore()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form127", Sub() ProgramFixture.ClickMenu(f, "ButtonItem78")), Form127)
+                        v.TextBox8.Text = "RfReceiptKept" : v.TextBox2.Text = "500"
+                        v.ToolStripButton2.PerformClick()
+                        v.ToolStripButton9.PerformClick()
+                        v.ToolStripButton1.PerformClick()
+                        v.ToolStripButton3.PerformClick()
+                    End Sub)
+        Assert.Single(Rows("select * from drarador022 where taa03 = 'RfReceiptKept'"))
+    End Sub
+
     ' The lease screen's Last and the rent contract screen's First step over their own contracts only (Form5 read a
     ' rent contract's row: A2886; Form144 found nothing at a lease's number).
     <Fact>
