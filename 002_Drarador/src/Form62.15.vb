@@ -258,7 +258,7 @@ Partial Public Class Form62
             Me.TextBox16.Focus()
             Exit Sub
         End If
-        If e.KeyChar = Chr(Keys.Escape) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             Me.ListBox2.Select()
             Me.ListBox2.Focus()
             Exit Sub
