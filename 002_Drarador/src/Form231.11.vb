@@ -144,7 +144,7 @@ Partial Public Class Form231
             TextBox16.Select()
             TextBox16.Focus()
             Exit Sub
-        ElseIf e.KeyChar = ChrW(Keys.Escape) Then
+        ElseIf e.KeyChar = ChrW(Keys.Enter) Then
             ListBox2.Select()
             ListBox2.Focus()
 
