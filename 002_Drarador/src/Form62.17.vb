@@ -341,6 +341,7 @@ Partial Public Class Form62
             ' The group's row must be deleted before the parent check below. That row itself
             ' carries mprime = num and would otherwise count as a remaining child.
             Call delet_record10("treetable1", "mcom", selected_mat)
+            If delet_record10_failed Then Exit Sub
 
             ' The table name comes from applying Modify_table three times to the key. delet_mat
             ' derives it the same way, and both must stay in step or they address different
@@ -527,8 +528,10 @@ Partial Public Class Form62
             oCmd.Connection.Close()
         End Try
     End Sub
+    Private delet_record10_failed As Boolean
     Sub delet_record10(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
 
+        delet_record10_failed = False
         Dim strdel = "delete from " & table_name & " where " & t1 & " = @t2"
         ' oCmd must already hold a connection from an earlier call, such as delet_table or
         ' delet_record11. This method opens and closes that connection but never creates one.
@@ -538,6 +541,7 @@ Partial Public Class Form62
             oCmd.Connection.Open()
             cmd6.ExecuteNonQuery()
         Catch ex As Exception : MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1443")
+            delet_record10_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
