@@ -303,6 +303,7 @@ Partial Public Class Form231
                 Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "دليل المواد", "Materials tree", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "مجموعة", "", "", data_row1("mnumber"), data_row1("mname"), "", "", "", "", "")
             End If
             delet_record10("treetable1", "mcom", selected_mat)
+            If delet_record10_failed Then Exit Sub
             nname = Modify_table(selected_mat)
             ' This is the same triple Modify_table derivation that delet_mat uses, so the dropped
             ' table matches the material-side name.
@@ -490,12 +491,14 @@ Partial Public Class Form231
             oCmd.Connection.Close()
         End Try
     End Sub
+    Private delet_record10_failed As Boolean
     ''' <summary>
     ''' This uses the connection already held by oCmd instead of creating one, so oCmd must have
     ''' been set by an earlier call such as delet_table or delet_record11. The table and column
     ''' names go straight into the SQL text; only the value is a parameter.
     ''' </summary>
     Sub delet_record10(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
+        delet_record10_failed = False
         Dim SQL As String = "delete " & "from " & table_name & " where " & t1 & " = @t2"
         Dim OleDbCmd = New SqlCommand(SQL, oCmd.Connection)
         OleDbCmd.Parameters.AddWithValue("@t2", If(t2, ""))
@@ -504,6 +507,7 @@ Partial Public Class Form231
             OleDbCmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1443")
+            delet_record10_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
