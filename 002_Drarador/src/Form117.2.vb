@@ -121,9 +121,9 @@ Partial Public Class Form117
                         name2 = Modify_table(name2)
                         name2 = Modify_table(name2)
                         Call get_nannn(TextBox13.Text.Trim)
-                        Call insert_record("bond1", Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Val(TextBox15.Text.Trim), 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
-                        Call insert_record3(name2, Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                        Call insert_record5("daily", Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Val(TextBox15.Text.Trim), 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                        Call insert_record("bond1", Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Label35.Text, 0, Label35.Text, E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
+                        Call insert_record3(name2, Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Label35.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                        Call insert_record5("daily", Label35.Text, 0, TextBox13.Text.Trim, bb1, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Label35.Text, 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         ProgressBar1.Value = 40
                     ElseIf i = 1 Then
                         If ComboBox4.Text.Trim <> "" AndAlso Val(TextBox15.Text.Trim) <> 0 Then
@@ -138,9 +138,9 @@ Partial Public Class Form117
                             name2 = Modify_table(name2)
                             name2 = Modify_table(name2)
                             Call get_nannn(TextBox13.Text.Trim)
-                            Call insert_record("bond1", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Val(TextBox15.Text.Trim), 0, Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
+                            Call insert_record("bond1", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Val(TextBox15.Text.Trim), Val(TextBox15.Text.Trim), E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
                             Call insert_record3(name2, 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                            Call insert_record5("daily", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Val(TextBox15.Text.Trim), 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record5("daily", 0, Val(TextBox15.Text.Trim), TextBox13.Text.Trim, bb2, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, Val(TextBox15.Text.Trim), bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                         ProgressBar1.Value = 50
                     ElseIf i = 2 Then
@@ -207,9 +207,9 @@ Partial Public Class Form117
                             name2 = Modify_table(name2)
                             name2 = Modify_table(name2)
                             Call get_nannn(ComboBox11.Text.Trim)
-                            Call insert_record("bond1", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, Label38.Text, 0, Label38.Text, E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
+                            Call insert_record("bond1", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, snnb1, "قيد", bb1, "", bas42, "1", ToolStripLabel4.Text, 1, 0, old_orderz1, "", 1, namze, kind_m, 0, Label38.Text, Label38.Text, E_Name_acc, "", Name_acc, code_acc, bas159, reselw, rsbar, "", "", "", "", "", "")
                             Call insert_record3(name2, 0, Label38.Text, ComboBox11.Text, bb3, dtt1, Val(snnb1), "قيد", bb1, "", old_orderz1, 0, 0, 0, "", 0, Label38.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                            Call insert_record5("daily", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", Label38.Text, 0, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            Call insert_record5("daily", 0, Label38.Text, ComboBox11.Text, bb3, dtt1, "قيد " & Val(snnb1), " ", ToolStripLabel4.Text, 1, "", old_orderz1, 0, 0, 0, "", 0, Label38.Text, bas42, "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                         End If
                     End If
                 Next i
