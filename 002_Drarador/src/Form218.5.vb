@@ -87,9 +87,9 @@ Partial Public Class Form218
                 snnb1 = nnb1
             End If
             '+++++++++++++++++++++++++++++++++++++++++++++++++++++++
-            strSQL69 = "select * from history "
-            ' No ORDER BY here, so "last" means the last row returned. orderz is this voucher's
-            ' history number, and every row written below carries it.
+            strSQL69 = "select * from history order by bar"
+            ' Ordered by bar, so the last row returned holds the highest number. orderz is this
+            ' voucher's history number, and every row written below carries it.
             data_adapter69 = New SqlClient.SqlDataAdapter(strSQL69, CSUD)
             data_set69 = New DataSet
             data_adapter69.Fill(data_set69)
