@@ -15,7 +15,7 @@ Partial Public Class Form67
                 ElseIf t1 < 10 Then
                     d = CDec("1.0" & t1)
                 Else
-                    d = CDec("1." & t1)
+                    d = 1 + CDec(t1) / 100
 
                 End If
             ElseIf t2 = 2 Then
@@ -23,7 +23,7 @@ Partial Public Class Form67
                     d = 1
                 Else
                     Dim x As Decimal = (100 - t1)
-                    d = CDec("0." & x)
+                    d = x / 100
                 End If
             End If
             Return d
