@@ -95,7 +95,9 @@ Partial Public Class Form120
                 ' When several rows share taa01, the last one by serial is the one shown.
                 Dim bin_image As Byte() = data_set20.Tables(0).Rows(kk20).Item("photo")
                 Dim ms As New System.IO.MemoryStream(bin_image)
+                Dim oldImg As Image = PictureBox5.Image
                 PictureBox5.Image() = System.Drawing.Bitmap.FromStream(ms)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
 
 
                 data_row20 = data_set20.Tables(0).Rows(kk20)
