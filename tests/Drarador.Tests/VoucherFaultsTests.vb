@@ -160,6 +160,29 @@ Public Class VoucherFaultsTests
         Assert.Equal(1, Rows("select * from bond1 where acount = '" & a & "' and debt = '185' and declaration like 'B35%'").Count)
     End Sub
 
+    ' Modules > service transactions review (Form117): a transaction with a payment of 30 and professional fees of 200
+    ' taxed at 15 on a tax account posts a daily journal copy whose debits (daily2) and credits (daily3) balance (the
+    ' client's credit for the payment and the tax credit went in as debits).
+    <Fact>
+    Public Sub AServiceTransactionsDailyCopyBalances()
+        Dim f = Company()
+        Dim a = Account("3503")
+        Dim b = Account("3505")
+        WithScreens(Sub(boxes)
+                        Dim t = CType(Opened("Form117", Sub() ProgramFixture.ClickMenu(f, "ButtonItem108")), Form117)
+                        t.ToolStripButton1.PerformClick()
+                        t.TextBox13.Text = a : t.ComboBox8.Text = "B117"
+                        t.ComboBox1.Text = b : t.ComboBox2.Text = b : t.ComboBox10.Text = b : t.ComboBox3.Text = b
+                        t.TextBox10.Text = "200" : t.TextBox17.Text = "15" : t.ComboBox11.Text = Account("3504")
+                        t.ComboBox4.Text = b : t.TextBox15.Text = "30" : t.TextBox7.Text = "B117 tax"
+                        t.ToolStripButton2.PerformClick()
+                    End Sub)
+        Dim n = CStr(Rows("select * from bond1 where declaration like '%/ B117 tax' order by bnumber").Last()("bnumber"))
+        Dim daily = Rows("select * from daily where bkind = N'قيد " & n & "'")
+        Assert.NotEmpty(daily)
+        Assert.Equal(daily.Sum(Function(r) Val(r("daily2") & "")), daily.Sum(Function(r) Val(r("daily3") & "")))
+    End Sub
+
     ' Instalments > instalment card (Form89): an account name typed in full takes the account's balance, so
     ' the card saves as it does when the name is picked from the list.
     <Fact>
