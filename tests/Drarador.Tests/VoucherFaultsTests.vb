@@ -183,6 +183,25 @@ Public Class VoucherFaultsTests
         Assert.Equal(daily.Sum(Function(r) Val(r("daily2") & "")), daily.Sum(Function(r) Val(r("daily3") & "")))
     End Sub
 
+    ' Vouchers > journal entry (Form120): lines of 60 typed on the grid's first and third rows, the second left blank,
+    ' are both saved by the second save button (the search for the last line stopped at the blank row, so the third
+    ' row's line was dropped and the voucher stored unbalanced).
+    <Fact>
+    Public Sub AJournalVoucherKeepsTheLineAfterABlankRow()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form120", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0301")), Form120)
+                        Edit(v.DataGridView1, 0, "Column8", "3501")
+                        Edit(v.DataGridView1, 0, "Column1", "60")
+                        Edit(v.DataGridView1, 2, "Column8", "3502")
+                        Edit(v.DataGridView1, 2, "Column2", "60")
+                        v.TextBox1.Text = "B120 gap"
+                        v.ToolStripButton10.PerformClick()
+                        Application.DoEvents()
+                    End Sub)
+        Assert.Equal(2, Rows("select * from bond1 where bnote = N'B120 gap'").Count)
+    End Sub
+
     ' Instalments > instalment card (Form89): an account name typed in full takes the account's balance, so
     ' the card saves as it does when the name is picked from the list.
     <Fact>
@@ -420,6 +439,15 @@ Public Class VoucherFaultsTests
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             Invoke(box, {New KeyPressEventArgs(text(0))})
         box.Text = text
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types the text into the grid's cell, as a user does.</summary>
+    Private Shared Sub Edit(g As DataGridView, row As Integer, column As String, text As String)
+        g.CurrentCell = g.Rows(row).Cells(column)
+        g.BeginEdit(True)
+        g.EditingControl.Text = text
+        g.EndEdit()
         Application.DoEvents()
     End Sub
 
