@@ -55,6 +55,9 @@ Partial Public Class Form132
             cmd.CommandTimeout = 1000
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
+        Finally
+            If oCmd IsNot Nothing AndAlso oCmd.Connection IsNot Nothing Then oCmd.Connection.Close()
         End Try
     End Sub
 
@@ -155,6 +158,7 @@ Partial Public Class Form132
                     Exit For
                 ElseIf i = kk20 Then
                     MsgBox("انت لاتملك صلاحية حذف الملف", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Next i
@@ -199,6 +203,7 @@ Partial Public Class Form132
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1028")
+            Throw
         Finally
             oCmd_del.Connection.Close()
         End Try
@@ -247,6 +252,7 @@ Partial Public Class Form132
                 CSUD = BuildUserConnectionString(data_base_name)
                 Dim cnn_serv As New SqlConnection(CSUD)
                 cnn_serv.Open()
+                cnn_serv.Close()
                 strSQL = "select * from user_gaid where uname = @uname"
                 data_adapter = New SqlDataAdapter(strSQL, CSUD)
                 data_adapter.SelectCommand.Parameters.AddWithValue("@uname", TextBox6.Text.Trim)
