@@ -263,8 +263,8 @@ Public Class Form137
                     insert_rec("drarador023", 0, 0, DataGridView1.Item(0, r1).Value, DataGridView1.Item(1, r1).Value, DataGridView1.Item(2, r1).Value, Val(DataGridView1.Item(3, r1).Value), Val(DataGridView1.Item(4, r1).Value), Val(DataGridView1.Item(5, r1).Value), Val(DataGridView1.Item(6, r1).Value), Val(DataGridView1.Item(7, r1).Value), Val(DataGridView1.Item(8, r1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, r1).Value), Val(DataGridView1.Item(10, r1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 End If
             Next
-            ' insert_rec and update_recordk show their own errors and return normally, so this
-            ' message appears even when a row failed.
+            ' insert_rec and update_recordk show their own errors and then rethrow, so this
+            ' message appears only when every row was written.
             MsgBox("تمت عملية الحفظ بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             ' Reloading re-reads what was written, so a limit saved as 0 shows again as 1.
             lod_grid(ComboBox2.Text, ComboBox1.Text)
@@ -295,6 +295,7 @@ Public Class Form137
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3016")
+            Throw
         Finally
             ' Each call opens its own connection and closes it here, also after a failed insert.
             oCmd.Connection.Close()
@@ -327,6 +328,7 @@ Public Class Form137
             SQLcommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2995")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -360,7 +362,7 @@ Public Class Form137
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
             If ComboBox1.Text.Trim <> "" And ComboBox2.Text.Trim <> "" And ComboBox3.Text.Trim <> "" Then
-                Dim r11 As Integer = DataGridView1.Rows.Count - 1
+                Dim r11 As Integer = DataGridView1.Rows.Count - 1 - If(DataGridView1.NewRowIndex >= 0, 1, 0)
                 Dim aa As String
                 Dim hhhh As Decimal
                 ' Val keeps the leading number: "12.5" gives 12.5, while "" or "abc" gives 0, so a
@@ -383,7 +385,7 @@ Public Class Form137
                         kk14 = data_set14.Tables(0).Rows.Count - 1
                         ' With exactly one price row, only the chosen column is set. Otherwise the
                         ' row is inserted with the values shown in the grid, as the save button
-                        ' does.
+                        ' does, and the chosen column is then set.
                         If kk14 = 0 Then
                             data_row14 = data_set14.Tables(0).Rows(kk14)
                             ser = data_row14("serial")
@@ -392,6 +394,7 @@ Public Class Form137
                             update_record20("drarador023", "taa06", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa06", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
                 ElseIf ComboBox3.Text = "1/2جملة" Then
@@ -410,6 +413,7 @@ Public Class Form137
                             update_record20("drarador023", "taa07", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa07", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
@@ -429,6 +433,7 @@ Public Class Form137
                             update_record20("drarador023", "taa08", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa08", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
@@ -448,6 +453,7 @@ Public Class Form137
                             update_record20("drarador023", "taa09", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa09", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
@@ -467,6 +473,7 @@ Public Class Form137
                             update_record20("drarador023", "taa10", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa10", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
@@ -486,6 +493,7 @@ Public Class Form137
                             update_record20("drarador023", "taa11", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa11", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
@@ -505,6 +513,7 @@ Public Class Form137
                             update_record20("drarador023", "taa14", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa14", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
@@ -524,6 +533,7 @@ Public Class Form137
                             update_record20("drarador023", "taa15", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         Else
                             insert_rec("drarador023", 0, 0, DataGridView1.Item(0, p1).Value, DataGridView1.Item(1, p1).Value, DataGridView1.Item(2, p1).Value, Val(DataGridView1.Item(3, p1).Value), Val(DataGridView1.Item(4, p1).Value), Val(DataGridView1.Item(5, p1).Value), Val(DataGridView1.Item(6, p1).Value), Val(DataGridView1.Item(7, p1).Value), Val(DataGridView1.Item(8, p1).Value), ComboBox2.Text, ComboBox1.Text, Val(DataGridView1.Item(9, p1).Value), Val(DataGridView1.Item(10, p1).Value), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                            update_record20("drarador023", "taa15", hhhh, "taa03", aa, "taa12", ComboBox2.Text)
                         End If
                     Next
 
