@@ -30,6 +30,8 @@ Partial Public Class Form138
                     ' SafeFileName "book.xls" (8) gives Substring(0, 7) = "C:\data".
                     naem62_3 = pthfile.Substring(0, pthfile.Length - t1 - 1)
 
+                Else
+                    Exit Sub
                 End If
             Catch ex As Exception
             End Try
@@ -86,12 +88,12 @@ Partial Public Class Form138
                         ' below gives both halves the full name.
                         For i = 0 To name.Length
                             If name.Substring(i, 1) = "-" Then
-                                ' This drops the character just before the hyphen as well as the
-                                ' hyphen. Example: "Ali - Riyadh Co" has its hyphen at index 4, so
-                                ' nm1 = Substring(0, 3) = "Ali" and nm2 = Substring(5, 10) = "
-                                ' Riyadh Co", which is trimmed at the insert. A hyphen at index 0
-                                ' gives a length of -1, which throws and falls to the Catch.
-                                nm1 = name.Substring(0, i - 1)
+                                ' This keeps everything before the hyphen and drops the hyphen.
+                                ' Example: "Ali - Riyadh Co" has its hyphen at index 4, so
+                                ' nm1 = Substring(0, 4) = "Ali " and nm2 = Substring(5, 10) = "
+                                ' Riyadh Co", both trimmed at the insert. A hyphen at index 0
+                                ' gives an empty first part.
+                                nm1 = name.Substring(0, i)
                                 nm2 = name.Substring(i + 1, name.Length - i - 1)
                                 Exit For
                             Else
@@ -256,8 +258,9 @@ Partial Public Class Form138
 
     Public Sub pr_photo()
 
+        Dim sqlCon As SqlConnection = Nothing
         Try
-            Dim sqlCon As New SqlConnection(CSUD)
+            sqlCon = New SqlConnection(CSUD)
             mat_name = Label55.Text
 
             ' picok "n" comes from the default-picture button and removes the stored photo row.
@@ -351,6 +354,8 @@ Partial Public Class Form138
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2773")
+        Finally
+            If sqlCon IsNot Nothing Then sqlCon.Close()
         End Try
 
     End Sub
