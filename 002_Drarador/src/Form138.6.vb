@@ -436,8 +436,9 @@ Partial Public Class Form138
             ' current culture's separator, which is not necessarily a slash.
             Label18.Text = Format(Now, "yyyy/MM/dd")
             new_n()
-            ' If get_number fails it only shows a message, so new_number keeps its earlier value
-            ' and Label55 and Label57 show that old number.
+            ' If get_number fails it shows a message and passes the error on, so Label55 and
+            ' Label57 are not set from an old number and, with nee cleared, nothing is saved.
+            nee = ""
             get_number("drarador027")
             Label55.Text = new_number
             Label57.Text = new_number
@@ -537,7 +538,9 @@ Partial Public Class Form138
             ' Image.FromFile keeps user.jpg locked while the image is shown. If the file cannot be
             ' loaded, control jumps to the Catch and the steps below (date picker, picok, label
             ' colours, focus) are skipped.
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(pp1 + "user.jpg")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             DateTimePicker1.Value = Now
 
             picok = "n"
@@ -583,6 +586,7 @@ Partial Public Class Form138
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2034")
+            Throw
         End Try
     End Sub
     ''' <summary>
