@@ -117,8 +117,11 @@ Partial Public Class Form138
                 ' what counts. Null arguments are written as empty strings.
                 Cmd.Parameters.AddWithValue("@p" & n, If(values(n), ""))
             Next
-            Cmd.ExecuteNonQuery()
-            Con.Close()
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                Con.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3147")
@@ -145,9 +148,8 @@ Partial Public Class Form138
                     delet_record2("drarador027", "taa65", idi)
                     MsgBox("تم الحذف البطاقة بنجاح ", MsgBoxStyle.OkOnly + MsgBoxStyle.MsgBoxRight, "تنبيه")
                     lod_view()
-                    ' If the reload leaves the list empty, Items(0) throws and the catch below
-                    ' shows the message.
-                    ListView1.Items(0).Selected = True
+                    ' If the reload leaves the list empty, no card is selected.
+                    If ListView1.Items.Count > 0 Then ListView1.Items(0).Selected = True
                 End If
             End If
 
@@ -167,7 +169,7 @@ Partial Public Class Form138
         Try
 
             If IM <> "" Then
-                OpenFileDialog1.InitialDirectory = IM
+                OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(IM)
             Else
                 OpenFileDialog1.InitialDirectory = "c:"
             End If
@@ -183,7 +185,9 @@ Partial Public Class Form138
 
             If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
                 ' Image.FromFile keeps the file open for as long as the image is in use.
+                Dim oldImg As System.Drawing.Image = PictureBox1.Image
                 PictureBox1.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 ' IM keeps the full path of the chosen file and becomes the starting folder the
                 ' next time the dialog opens.
                 IM = OpenFileDialog1.FileName
@@ -455,6 +459,7 @@ Partial Public Class Form138
             data_set4 = New DataSet()
             data_adapter4.Fill(data_set4)
             kv = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImg As System.Drawing.Image = PictureBox1.Image
             ' A stored photo is used only when exactly one hamzaph row matches r_photo. With zero
             ' or several matches, wph.jpg from pp1 is used instead.
             If kv = 0 Then
@@ -469,12 +474,13 @@ Partial Public Class Form138
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 + "wph.jpg")
             End If
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
             Dim ms2 As System.IO.MemoryStream = New System.IO.MemoryStream()
             ' The image is saved in its own RawFormat, so the bytes keep the format it was loaded
             ' in.
             PictureBox1.Image.Save(ms2, PictureBox1.Image.RawFormat)
-            Dim ImgBData As Byte() = ms2.GetBuffer()
+            Dim ImgBData As Byte() = ms2.ToArray()
             ms2.Close()
             Dim CS As SqlConnection
             CS = New SqlConnection(CSUD)
@@ -487,8 +493,11 @@ Partial Public Class Form138
             oParam = com.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image))
             oParam.Value = ImgBData
             CS.Open()
-            com.ExecuteNonQuery()
-            CS.Close()
+            Try
+                com.ExecuteNonQuery()
+            Finally
+                CS.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4691")
             Exit Sub
