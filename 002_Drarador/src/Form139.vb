@@ -196,6 +196,7 @@ Public Class Form139
     Public Sub arsal_sms(ByVal t1 As String, ByVal t2 As String)
         Try
             Dim brwse As New WebBrowser
+            AddHandler brwse.DocumentCompleted, Sub(s As Object, a As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf brwse.Dispose))
             strtd = Format(DateTimePicker7.Value, "yyyy/MM/dd")
             m400 = DateTimePicker7.Value.Minute
             h400 = DateTimePicker7.Value.Hour
@@ -461,6 +462,7 @@ SS1:
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
+        ListView1.Items.Clear()
         strSQL2 = "select * from drarador027 order by taa65"
         data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
         data_set2 = New DataSet
@@ -473,13 +475,15 @@ SS1:
             item.SubItems.Add(data_row2("taa15"))
             item.SubItems.Add(data_row2("taa16"))
             item.SubItems.Add(data_row2("taa08"))
+            item.SubItems.Add(Val(data_row2("taa32")))
         Next
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         GroupBox1.Visible = True
         GroupBox1.BringToFront()
-        strSQL5 = "select * from drarador027 order by taa65"
+        ListView2.Items.Clear()
+        strSQL5 = "select distinct taa06 from drarador027 order by taa06"
         data_adapter5 = New SqlDataAdapter(strSQL5, CSUD)
         data_set5 = New DataSet
         data_adapter5.Fill(data_set5)
@@ -507,6 +511,7 @@ SS1:
                     item.SubItems.Add(data_row6("taa15"))
                     item.SubItems.Add(data_row6("taa16"))
                     item.SubItems.Add(data_row6("taa08"))
+                    item.SubItems.Add(Val(data_row6("taa32")))
                 Next
             End If
         Next
@@ -597,7 +602,7 @@ SS1:
 
                 If bllance_sms = 1 Then
                     Dim d1 As String = Val(TextBox5.Text.Trim) & Val(TextBox1.Text.Trim)
-                    arsal_sms(d1, bbss14)
+                    arsal_sms(d1, "0")
                 Else
                     Exit Sub
                 End If
@@ -664,7 +669,7 @@ SS1:
                         n_tzk11 = ListView1.Items(i).SubItems(3).Text.Trim
                         Chk_sms_change()
                         If bllance_sms = 1 Then
-                            arsal_sms(n_tzk11, bbss14)
+                            arsal_sms(n_tzk11, ListView1.Items(i).SubItems(4).Text.Trim)
                         Else
                             Exit Sub
                         End If
