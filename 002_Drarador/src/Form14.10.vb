@@ -142,7 +142,9 @@ Partial Public Class Form14
         ddd.Open()
         dbw.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(TextBox1.Text))
         asd = New DataSet : dbw.Fill(asd)
+        ddd.Close()
         n = asd.Tables(0).Rows.Count - 1
+        If n < 0 Then Exit Sub
         ListBox7.Items.Clear() : ListBox8.Items.Clear()
         For i = 0 To n
             data_row = asd.Tables(0).Rows(i)
