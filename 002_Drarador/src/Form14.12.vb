@@ -24,6 +24,8 @@ Partial Public Class Form14
         End Sub
     End Class
 #End Region
+    Private ReadOnly optionPlainFont As New Font("Traditional Arabic", 14, FontStyle.Regular)
+    Private ReadOnly optionHoverFont As New Font("Traditional Arabic", 14, FontStyle.Regular Or FontStyle.Underline Or FontStyle.Bold)
     Private Sub Button22_Enter(sender As Object, e As EventArgs) Handles Button22.Enter
         ' Keyboard focus on Button22 mirrors hovering Label85: clear both labels, then underline
         ' Label85.
@@ -57,12 +59,12 @@ Partial Public Class Form14
     End Sub
     Private Sub Label84_MouseMove(sender As Object, e As MouseEventArgs) Handles Label84.MouseMove
         Label86_MouseMove(sender, e)
-        Label84.Font = New Font("Traditional Arabic", 14, FontStyle.Regular Or FontStyle.Underline Or FontStyle.Bold)
+        Label84.Font = optionHoverFont
 
     End Sub
     Private Sub Label85_MouseMove(sender As Object, e As MouseEventArgs) Handles Label85.MouseMove
         Label86_MouseMove(sender, e)
-        Label85.Font = New Font("Traditional Arabic", 14, FontStyle.Regular Or FontStyle.Underline Or FontStyle.Bold)
+        Label85.Font = optionHoverFont
 
     End Sub
     ''' <summary>
@@ -70,8 +72,8 @@ Partial Public Class Form14
     ''' one option is underlined at a time. It ignores e, so callers may pass Nothing.
     ''' </summary>
     Private Sub Label86_MouseMove(sender As Object, e As MouseEventArgs) Handles Label86.MouseMove
-        Label84.Font = New Font("Traditional Arabic", 14, FontStyle.Regular)
-        Label85.Font = New Font("Traditional Arabic", 14, FontStyle.Regular)
+        Label84.Font = optionPlainFont
+        Label85.Font = optionPlainFont
 
     End Sub
     ''' <summary>
