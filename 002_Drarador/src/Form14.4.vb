@@ -103,6 +103,7 @@ Partial Public Class Form14
         data_adapter = New SqlDataAdapter(sql, m_ConnectString)
         data_set = New DataSet
         data_adapter.Fill(data_set)
+        db_connection.Close()
         ' Display the results.
         DisplayResults()
         data_table = data_set.Tables(0)
@@ -147,9 +148,10 @@ Partial Public Class Form14
             name1 = Modify_table(bal_box)
             name1 = Modify_table(name1)
             name1 = Modify_table(name1)
+            Dim db_connection2 As SqlConnection = Nothing
             Try
                 Dim select_clause1 As String = "select * from " & name1
-                Dim db_connection2 As New SqlConnection(CSUD)
+                db_connection2 = New SqlConnection(CSUD)
                 db_connection2.Open()
                 Dim data_adapter2 As New SqlDataAdapter(select_clause1, CSUD)
                 data_set2 = New DataSet
@@ -159,6 +161,10 @@ Partial Public Class Form14
                 GroupBox9.Visible = True
                 Button19.Select()
                 Exit Sub
+            Finally
+                If db_connection2 IsNot Nothing Then
+                    db_connection2.Dispose()
+                End If
             End Try
         End If
         If (number <> "") Then
@@ -276,6 +282,7 @@ Partial Public Class Form14
         ' Create and populate a DataSet.
         Dim data_adapter3 As New SqlDataAdapter(sql3, m_ConnectString)
         data_adapter3.Fill(data_set3)
+        db_connection3.Close()
         ' Display the results.
         DisplayResults()
 
@@ -291,6 +298,17 @@ Partial Public Class Form14
 
         Dim che1 As Integer
         che1 = data_set3.Tables(0).Rows.Count - 1
+        If che1 < 0 Then 'empt
+            updat = 0
+            Label40.Enabled = False
+            Label24.Enabled = False
+            Label25.Enabled = False
+            MenuItem2.Enabled = False
+            MenuItem4.Enabled = False
+            MenuItem8.Enabled = False
+            Label26_Click(sender, e)
+            Exit Sub
+        End If
         If che1 >= 0 Then
             Label78.DataBindings.Clear()
             DomainUpDown1.DataBindings.Clear()
