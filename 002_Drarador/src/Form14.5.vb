@@ -90,8 +90,8 @@ Partial Public Class Form14
 
 
                     data_row2 = data_set.Tables("treetable").Rows(j)
-                    ListBox8.Items.Add(data_row2("depo"))
-                    ListBox8.Items.Add(data_row2("credeb"))
+                    ListBox9.Items.Add(data_row2("depo"))
+                    ListBox9.Items.Add(data_row2("credeb"))
 
                 Next
 
@@ -130,7 +130,7 @@ Partial Public Class Form14
 
                 Dim bag6 As Decimal = ListBox9.Items.Item(2 * i)
 
-                If bag6 = 0 Then Exit For
+                If bag6 = 0 Then Continue For
 
                 ProgressBar1.Value = 75
 
@@ -144,7 +144,7 @@ Partial Public Class Form14
                         k = f + b
                     End If
                     If k > bag6 Then
-                        Label73.Text = " حساب " & DataGrid1.Item(i, 1).ToString & "  قد تجاوز اعتماده المخصص"
+                        Label73.Text = " حساب " & DataGrid1.Item(i, 2).ToString & "  قد تجاوز اعتماده المخصص"
                         Label71.Text = bag6
                         Label70.Text = f
                         Label69.Text = k
@@ -169,7 +169,7 @@ Partial Public Class Form14
                         Label71.Text = bag6
                         Label70.Text = Abs(f)
                         Label69.Text = Abs(k)
-                        Label68.Text = Abs(k + bag6)
+                        Label68.Text = Abs(k) - bag6
                         GroupBox10.Visible = True
                         ProgressBar1.Value = 90
                         ProgressBar1.Visible = False
@@ -186,9 +186,10 @@ Partial Public Class Form14
         Next
 
         If gdep <> 0 Then
+            k = balance
             For i = 0 To lin
                 If gkin = 1 Then
-                    k = balance + DataGrid1.Item(i, 0) - DataGrid1.Item(i, 1)
+                    k = k + DataGrid1.Item(i, 0) - DataGrid1.Item(i, 1)
                     If k > gdep Then
                         Label73.Text = " حساب " & TextBox3.Text.Trim & "  قد تجاوز اعتماده المخصص"
                         Label71.Text = gdep
@@ -203,13 +204,13 @@ Partial Public Class Form14
                     End If
                 ElseIf gkin = 2 Then
 
-                    k = balance + DataGrid1.Item(i, 0) - DataGrid1.Item(i, 1)
+                    k = k + DataGrid1.Item(i, 0) - DataGrid1.Item(i, 1)
                     If System.Math.Abs(k) > gdep Then
                         Label73.Text = " حساب " & TextBox3.Text.Trim & "  قد تجاوز اعتماده المخصص"
                         Label71.Text = gdep
                         Label70.Text = Abs(balance)
                         Label69.Text = Abs(k)
-                        Label68.Text = Abs(k + gdep)
+                        Label68.Text = Abs(k) - gdep
                         GroupBox10.Visible = True
                         ProgressBar1.Value = 90
                         ProgressBar1.Visible = False
