@@ -158,7 +158,7 @@ Partial Public Class Form14
                 ds8 = New DataSet()
                 data_adapter8.Fill(ds8)
                 nn = ds8.Tables("treetable").Rows.Count() - 1
-                For j = 0 To nn
+                For j = 0 To Math.Min(nn, 0)
                     Dim ROW8 As DataRow = ds8.Tables("treetable").Rows.Item(j)
 
                     ListBox9.Items.Add(ROW8("depo"))
@@ -168,6 +168,9 @@ Partial Public Class Form14
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1720")
             End Try
+            Do While ListBox9.Items.Count < 2 * i + 2
+                ListBox9.Items.Add(0)
+            Loop
         Next i
 
 
@@ -181,6 +184,8 @@ Partial Public Class Form14
             strSQL = "select * from " & quote_name(nam_me)
             Dim ds7 As New DataSet()
             Try
+                If DataGrid1.Item(i, 0).ToString = "" Then DataGrid1.Item(i, 0) = 0
+                If DataGrid1.Item(i, 1).ToString = "" Then DataGrid1.Item(i, 1) = 0
 
                 Dim data_adapter7 = New SqlDataAdapter(strSQL, CSUD)
                 data_adapter7.TableMappings.Add("Table", "treetable")
@@ -198,13 +203,13 @@ Partial Public Class Form14
                 ' current debit-minus-credit balance of the account table.
                 balancec1 = nowbalc - nowbald
                 ' ListBox9 holds two items per grid row, the allocation (depo) at 2*i and its kind
-                ' (credeb) at 2*i+1. This only lines up when each account matched exactly one
-                ' treetable row above.
+                ' (credeb) at 2*i+1. The first treetable row of each account is used, and an
+                ' account with none gets a zero allocation.
                 balanced1 = ListBox9.Items.Item(2 * i)
 
-                ' A zero allocation ends the whole check loop, so rows after it are not tested
-                ' against their own budgets.
-                If balanced1 = 0 Then Exit For
+                ' A zero allocation means no budget, so this row is skipped and the next row is
+                ' still tested against its own budget.
+                If balanced1 = 0 Then Continue For
 
                 ProgressBar1.Value = 75
                 Label63.Text = "تجاهل وإضافة"
@@ -248,7 +253,7 @@ Partial Public Class Form14
                         Label71.Text = balanced1
                         Label70.Text = Math.Abs(balancec1)
                         Label69.Text = Math.Abs(forcastdebt)
-                        Label68.Text = Math.Abs(forcastdebt + balanced1)
+                        Label68.Text = Math.Abs(forcastdebt) - balanced1
                         GroupBox10.Visible = True
                         ProgressBar1.Value = 90
                         ProgressBar1.Visible = False
@@ -260,20 +265,23 @@ Partial Public Class Form14
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
         Next i
 
-        ' A nonzero gdep gives the counter account in TextBox3 its own allocation. Each row is
-        ' tested on its own from balance, not as a running total.
+        ' A nonzero gdep gives the counter account in TextBox3 its own allocation. The rows are
+        ' added to balance as a running total, so their combined effect is tested.
         If gdep <> 0 Then
+            forcastdebt = balance
             For i = 0 To lin
                 If gkin = 1 Then
                     If DataGrid1.Item(i, 0) = 0 Then
                         ncak = DataGrid1.Item(i, 1)
-                        forcastdebt = balance - ncak
+                        forcastdebt = forcastdebt - ncak
                     Else
                         ncak = DataGrid1.Item(i, 0)
-                        forcastdebt = balance + ncak
+                        forcastdebt = forcastdebt + ncak
                     End If
 
                     If forcastdebt > gdep Then
@@ -293,10 +301,10 @@ Partial Public Class Form14
 
                     If DataGrid1.Item(i, 0) = 0 Then
                         ncak = DataGrid1.Item(i, 1)
-                        forcastdebt = balance - ncak
+                        forcastdebt = forcastdebt - ncak
                     Else
                         ncak = DataGrid1.Item(i, 0)
-                        forcastdebt = balance + ncak
+                        forcastdebt = forcastdebt + ncak
                     End If
 
                     If Math.Abs(forcastdebt) > gdep Then
@@ -304,7 +312,7 @@ Partial Public Class Form14
                         Label71.Text = gdep
                         Label70.Text = Math.Abs(balance)
                         Label69.Text = Math.Abs(forcastdebt)
-                        Label68.Text = Math.Abs(forcastdebt + gdep)
+                        Label68.Text = Math.Abs(forcastdebt) - gdep
                         GroupBox10.Visible = True
                         ProgressBar1.Value = 90
                         ProgressBar1.Visible = False
