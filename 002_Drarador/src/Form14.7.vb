@@ -241,6 +241,7 @@ Partial Public Class Form14
         data_adapter = New SqlDataAdapter(SQL, m_ConnectString)
         data_set = New DataSet
         data_adapter.Fill(data_set)
+        oConnection.Close()
         data_table = data_set.Tables(0)
         'New ITEms
 
@@ -286,7 +287,7 @@ Partial Public Class Form14
         'check for ranks
         If urank >= DomainUpDown1.Text Then
             ' Reached only when the user's rank is at least the voucher's brank. Otherwise the
-            ' grid, lists and totals keep what they showed before.
+            ' grid, lists and totals are emptied and the edit controls disabled.
             DisplayResults()
             DataGrid1.DataSource = data_set.Tables(0)
 
@@ -427,7 +428,28 @@ Partial Public Class Form14
 
 
             Cursor = Cursors.Default
+        Else
+            clear_voucher()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A voucher above the user's rank: its number stays in TextBox1, the grid, lists and totals
+    ''' are emptied and the edit, delete and print controls disabled.
+    ''' </summary>
+    Private Sub clear_voucher()
+        DataGrid1.DataSource = data_set.Tables(0).Clone()
+        ListBox4.Items.Clear()
+        ListBox5.Items.Clear()
+        lin = -1
+        Label9.Text = "00.00" : Label10.Text = "00.00" : Label11.Text = "00.00" : Label12.Text = "00.00"
+        Label24.Enabled = False
+        MenuItem2.Enabled = False
+        Label25.Enabled = False
+        MenuItem4.Enabled = False
+        Label40.Enabled = False
+        MenuItem8.Enabled = False
+        Cursor = Cursors.Default
     End Sub
     Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label13.Click
         ' Same guard as Label27_Click. Here action records 1 and the previous voucher is not
@@ -491,6 +513,7 @@ Partial Public Class Form14
             data_adapter = New SqlDataAdapter(SQL, m_ConnectString)
             data_set = New DataSet
             data_adapter.Fill(data_set)
+            oConnection.Close()
             data_table = data_set.Tables(0)
             'New ITEms
 
@@ -651,6 +674,8 @@ Partial Public Class Form14
 
                 Cursor = Cursors.Default
 
+            Else
+                clear_voucher()
             End If
         End If
     End Sub
