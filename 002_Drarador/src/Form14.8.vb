@@ -79,6 +79,7 @@ Partial Public Class Form14
             SqlClient.SqlDataAdapter(sql, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        db_connection.Close()
         data_table = data_set.Tables(0)
         Label78.DataBindings.Clear()
         DomainUpDown1.DataBindings.Clear()
@@ -148,10 +149,10 @@ Partial Public Class Form14
             TextBox2.DataBindings.Add("text", data_table, "declaration")
             ComboBox19.DataBindings.Add("text", data_table, "bon1")
             TextBox3.DataBindings.Add("text", data_table, "gacount")
-            Label17.DataBindings.Add("text", data_table, "bal1".ToString.Trim)
-            Label18.DataBindings.Add("text", data_table, "bal2".ToString.Trim)
-            old_name = TextBox3.Text
             new_balance(TextBox3.Text)
+            Label18.DataBindings.Add("text", data_table, "bal1".ToString.Trim)
+            Label17.DataBindings.Add("text", data_table, "bal2".ToString.Trim)
+            old_name = TextBox3.Text
             f = DataGrid1.VisibleRowCount
             c = 0
             d = 0
@@ -311,6 +312,7 @@ Partial Public Class Form14
             SqlClient.SqlDataAdapter(sql, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        db_connection.Close()
         data_table = data_set.Tables(0)
         Label78.DataBindings.Clear()
         DomainUpDown1.DataBindings.Clear()
@@ -374,7 +376,6 @@ Partial Public Class Form14
                 Cursor = Cursors.Default
                 Exit Sub
             End If
-            new_balance(TextBox3.Text)
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
             TextBox2.DataBindings.Clear()
@@ -386,6 +387,7 @@ Partial Public Class Form14
             TextBox2.DataBindings.Add("text", data_table, "bnote")
             ComboBox19.DataBindings.Add("text", data_table, "bon1")
             TextBox3.DataBindings.Add("text", data_table, "gacount")
+            new_balance(TextBox3.Text)
             Label18.DataBindings.Add("text", data_table, "bal1".ToString.Trim)
             Label17.DataBindings.Add("text", data_table, "bal2".ToString.Trim)
             old_name = TextBox3.Text
@@ -516,6 +518,7 @@ Partial Public Class Form14
             SqlClient.SqlDataAdapter(sql, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        db_connection.Close()
         data_table = data_set.Tables(0)
         Label78.DataBindings.Clear()
         DomainUpDown1.DataBindings.Clear()
@@ -576,7 +579,6 @@ Partial Public Class Form14
                 Cursor = Cursors.Default
                 Exit Sub
             End If
-            new_balance(TextBox3.Text)
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
             TextBox2.DataBindings.Clear()
@@ -588,6 +590,7 @@ Partial Public Class Form14
             TextBox2.DataBindings.Add("text", data_table, "bnote")
             ComboBox19.DataBindings.Add("text", data_table, "bon1")
             TextBox3.DataBindings.Add("text", data_table, "gacount")
+            new_balance(TextBox3.Text)
             Label18.DataBindings.Add("text", data_table, "bal1".ToString.Trim)
             Label17.DataBindings.Add("text", data_table, "bal2".ToString.Trim)
             old_name = TextBox3.Text
@@ -700,6 +703,7 @@ Partial Public Class Form14
             SqlClient.SqlDataAdapter(sql, m_ConnectString)
         data_set = New DataSet()
         data_adapter.Fill(data_set)
+        db_connection.Close()
         DisplayResults()
         DataGrid1.DataSource = data_set.Tables(0)
         data_table = data_set.Tables(0)
