@@ -466,9 +466,13 @@ Partial Public Class Form14
         sq = "select * from " & name1
         Dim conn As New SqlConnection(CSUD)
         conn.Open()
-        Dim da As New SqlDataAdapter(sq, CSUD)
+        Dim da As New SqlDataAdapter(sq, conn)
         ds = New DataSet
-        da.Fill(ds)
+        Try
+            da.Fill(ds)
+        Finally
+            conn.Close()
+        End Try
         good = ds.Tables(0).Rows.Count - 1
         ' An account table with no rows leaves bd and bc at 0, and gdep and gkin keep their
         ' previous values.
