@@ -280,6 +280,6 @@ Partial Public Class Form14
     ''' export surfaces only then as EntryPointNotFoundException.
     ''' </summary>
     Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (
-ByVal HKL As Long, ByVal flags As Long) As Long
+ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
 End Class
