@@ -151,6 +151,7 @@ Public Class Form140
     Dim strSQL6 As String
     Dim msst As Integer = 6
     Dim cr11 As Integer
+    Dim building As Boolean
     ''' <summary>
     ''' DateTimePicker1 starts at ffdate. close_lan 1 or 3 shows the name in Column2 (mklfa2), and 2
     ''' shows Column6 (mklfa10). Any other value leaves both columns as the designer set them.
@@ -415,7 +416,9 @@ Public Class Form140
         Dim s4 As Decimal
         Dim s5 As Decimal
         Dim s6 As Decimal
+        If building Then Exit Sub
         Try
+            building = True
             Cursor = Cursors.WaitCursor
             DataGridView1.Rows.Clear()
             ' bshow1 is rebuilt on every run and the grid is filled from it at the end. A failed
@@ -449,7 +452,7 @@ Public Class Form140
                     Sppr(q, kk4)
                     ProgressBar1.Value = ppr
                     ' DoEvents keeps the progress bar and window painting. Clicks are handled
-                    ' during it too, including the level links that call this method again.
+                    ' during it too; a level link that calls this method again returns at once.
                     Application.DoEvents()
                 Next
 
@@ -752,6 +755,7 @@ Public Class Form140
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3163")
         Finally
+            building = False
             Cursor = Cursors.Default
         End Try
     End Sub
@@ -1088,6 +1092,7 @@ Public Class Form140
             data_adapter11.Fill(dsph1)
             kk11 = dsph1.Tables(0).Rows.Count - 1
 
+            Dim oldImage As Image = PictureBox1.Image
             If kk11 = 0 Then
                 Dim bytes() As Byte = CType(dsph1.Tables(0).Rows(kk11)("photo"), Byte())
                 Dim stream As System.IO.MemoryStream = New System.IO.MemoryStream(bytes)
@@ -1095,6 +1100,7 @@ Public Class Form140
             Else
                 PictureBox1.Image = Image.FromFile(pp1 + "wph.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
 
             Dim oStream As New MemoryStream
@@ -1104,12 +1110,12 @@ Public Class Form140
 
 
             ' retrieve them as array of bytes
-            Dim arrData() As Byte = oStream.GetBuffer()
+            Dim arrData() As Byte = oStream.ToArray()
 
             ' we can close the stream now
             oStream.Close()
 
-            Dim sqlconn As New SqlConnection(CSUD)
+            Using sqlconn As New SqlConnection(CSUD)
 
 
             '' Setup Insert Command
@@ -1130,6 +1136,7 @@ Public Class Form140
             CMDPic.ExecuteNonQuery()
             'close connection
             sqlconn.Close()
+            End Using
 
 
         Catch ex As Exception
