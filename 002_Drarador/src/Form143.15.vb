@@ -8,7 +8,7 @@ Partial Public Class Form143
     ''' </summary>
     Sub get_price_un(t1 As String, t2 As String, t3 As String, t4 As String)
         Dim u1, u2, u3 As String
-        Dim s1, s2, s3 As Decimal
+        Dim s1, s2, s3, uc As Decimal
         Try
             ' Without a customer account, the customer-last-price mode falls back to the item's
             ' last sale price.
@@ -64,6 +64,14 @@ Partial Public Class Form143
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     cost = data_row13.Item("mmed")
                 End If
+                uc = cost
+                If u1 = t4 Then
+                    uc = cost
+                ElseIf u2 = t4 Then
+                    uc = cost * s1
+                ElseIf u3 = t4 Then
+                    uc = cost * s2
+                End If
                 ' Each tier reads its own column per unit: consumer uses pro6, trem17 and trem23
                 ' for units 1 to 3. If t4 matches no unit, s3 stays 0.
                 If t3 = "مستهلك" Or t3 = "Customer" Then
@@ -75,13 +83,13 @@ Partial Public Class Form143
                         s3 = data_row12.Item("trem23")
                     End If
                     ' With pricing "0", s3 is a fixed price. With "1", s3 is a markup percent on
-                    ' cost: cost 80 and s3 25 give 80 + 80*25/100 = 100. A cost of zero or below
+                    ' the cost of unit t4: cost 80 and s3 25 give 80 + 80*25/100 = 100. A cost of zero or below
                     ' gives 0. Any other pricing value leaves d_price as an earlier call set it.
                     If data_row12.Item("pricing") = "0" Then
                         d_price = s3
                     ElseIf data_row12.Item("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + ((cost * s3) / 100)
+                            d_price = uc + ((uc * s3) / 100)
                         Else
                             d_price = 0
                         End If
@@ -98,7 +106,7 @@ Partial Public Class Form143
                         d_price = s3
                     ElseIf data_row12.Item("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + ((cost * s3) / 100)
+                            d_price = uc + ((uc * s3) / 100)
                         Else
                             d_price = 0
                         End If
@@ -115,7 +123,7 @@ Partial Public Class Form143
                         d_price = s3
                     ElseIf data_row12.Item("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + ((cost * s3) / 100)
+                            d_price = uc + ((uc * s3) / 100)
                         Else
                             d_price = 0
                         End If
@@ -132,7 +140,7 @@ Partial Public Class Form143
                         d_price = s3
                     ElseIf data_row12.Item("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + ((cost * s3) / 100)
+                            d_price = uc + ((uc * s3) / 100)
                         Else
                             d_price = 0
                         End If
@@ -149,7 +157,7 @@ Partial Public Class Form143
                         d_price = s3
                     ElseIf data_row12.Item("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + ((cost * s3) / 100)
+                            d_price = uc + ((uc * s3) / 100)
                         Else
                             d_price = 0
                         End If
@@ -166,7 +174,7 @@ Partial Public Class Form143
                         d_price = s3
                     ElseIf data_row12.Item("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + ((cost * s3) / 100)
+                            d_price = uc + ((uc * s3) / 100)
                         Else
                             d_price = 0
                         End If
