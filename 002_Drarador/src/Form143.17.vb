@@ -98,8 +98,8 @@ Partial Public Class Form143
                     End If
                     ' ttr is raised around this write so TextBox6_TextChanged exits at its first
                     ' check and does not recompute TextBox17 while TextBox17 is being handled. The
-                    ' other branches write TextBox6 without raising it, so that handler runs and
-                    ' rewrites TextBox17 too.
+                    ' branches without a deduction write TextBox6 without raising it, so that handler
+                    ' runs and rewrites TextBox17 too.
                     ttr = 1
                     TextBox6.Text = llpp.ToString(countn)
                     ttr = 0
@@ -120,7 +120,9 @@ Partial Public Class Form143
                     Else
                         llpp = Val(Label22.Text) - Val(Label23.Text) - ((Val(Label33.Text) - (Val(Label33.Text) / Val(TextBox18.Text)))) - Val(TextBox17.Text)
                     End If
+                    ttr = 1
                     TextBox6.Text = llpp.ToString(countn)
+                    ttr = 0
                 Else
                     ' A zero or negative TextBox18 is written back as 0. That fires
                     ' TextBox18_TextChanged, which runs tut().
@@ -252,15 +254,17 @@ Partial Public Class Form143
                     data_adapter89.Fill(data_set89)
                     kk89 = data_set89.Tables(0).Rows.Count - 1
                     ' The deletes run only when a billt row with this bnumber exists. The form
-                    ' reset below runs after any confirmed delete.
+                    ' reset below runs after a confirmed delete that did not fail.
                     If kk89 >= 0 Then
                         data_row89 = data_set89.Tables(0).Rows(kk89)
 
                         ' Only rows whose bill16 is i1, i2 or i18 are removed. Each call opens its
-                        ' own connection, so the three deletes do not depend on one another.
+                        ' own connection, and a failed delete stops the ones after it.
+                        delet_failed89 = False
                         delet_record89("billt", "bnumber", Modify_num(now_number_bill), "bill16", "i1")
-                        delet_record89("billt", "bnumber", Modify_num(now_number_bill), "bill16", "i2")
-                        delet_record89("billt", "bnumber", Modify_num(now_number_bill), "bill16", "i18")
+                        If Not delet_failed89 Then delet_record89("billt", "bnumber", Modify_num(now_number_bill), "bill16", "i2")
+                        If Not delet_failed89 Then delet_record89("billt", "bnumber", Modify_num(now_number_bill), "bill16", "i18")
+                        If delet_failed89 Then Exit Sub
 
                     End If
                 Else
@@ -298,6 +302,8 @@ Partial Public Class Form143
         End Try
     End Sub
 
+    Private delet_failed89 As Boolean
+
     Public Sub delet_record89(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String)
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
@@ -311,8 +317,9 @@ Partial Public Class Form143
             oCmd.Connection.Open()
             com.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the caller carries on after a failed
-            ' delete.
+            ' Errors are shown here and not rethrown; delet_failed89 records the failure for the
+            ' caller.
+            delet_failed89 = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4979")
         Finally
             ' The connection is closed even when the open or the delete fails.
