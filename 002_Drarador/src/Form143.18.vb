@@ -430,13 +430,15 @@ Partial Public Class Form143
                 Dim ms As New IO.MemoryStream(img)
                 PictureBox1.Image = Image.FromStream(ms)
             Else
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                Dim oldImg As Image = PictureBox1.Image
+                PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(pp1 & "wph.jpg")))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
 
             Dim m As New IO.MemoryStream ' stream that saves img data
             ' The image is re-encoded in its own format before it is stored.
             PictureBox1.Image.Save(m, PictureBox1.Image.RawFormat)
-            Dim im() As Byte = m.GetBuffer
+            Dim im() As Byte = m.ToArray()
             m.Close()
             Dim cn32 As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
@@ -446,8 +448,11 @@ Partial Public Class Form143
             With cms.Parameters
                 .Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = im
                 cn32.Open()
-                cms.ExecuteNonQuery()
-                cn32.Close()
+                Try
+                    cms.ExecuteNonQuery()
+                Finally
+                    cn32.Close()
+                End Try
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1063")
