@@ -347,7 +347,7 @@ Partial Public Class Form143
 
 
                         s1 = s1 + CType(data_row32.Item("a_in"), Double)
-                        s2 = s2 + CType(data_row32.Item("a_in"), Double)
+                        s2 = s2 + CType(data_row32.Item("a_out"), Double)
 
                     Next
 
