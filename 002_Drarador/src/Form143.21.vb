@@ -1221,8 +1221,8 @@ Partial Public Class Form143
                     cout0 = Val(TextBox17.Text.Trim) - Val(Label41.Text.Trim)
 
                     cout0.ToString(countn)
-                    ' CStr formats cout0 with the current culture's default decimal formatting.
-                    Gee.DrawString(CStr(cout0), fontRest, Brushes.Black, New RectangleF(restLeft, restTop, restWidth, restHeight), formatRest)
+                    ' cout0 is drawn using the countn format string.
+                    Gee.DrawString(cout0.ToString(countn), fontRest, Brushes.Black, New RectangleF(restLeft, restTop, restWidth, restHeight), formatRest)
                 End If
 
             End If
