@@ -51,8 +51,9 @@ Partial Public Class Form143
             data_set3 = New DataSet()
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
+            Dim dates_table As DataTable = data_set3.Tables(0)
             For i As Integer = 0 To kk3 Step 1
-                data_row3 = data_set3.Tables(0).Rows(i)
+                data_row3 = dates_table.Rows(i)
                 If i = 0 Then
                     r1_n1 = data_row3.Item("v_end")
                     If jard_exp(ss, r1_n1) > 0 Then
