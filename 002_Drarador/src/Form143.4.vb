@@ -28,7 +28,7 @@ Partial Public Class Form143
     End Sub
     Public Sub AutoNumberDataGridRows(ByVal dgv As DataGridView)
         Try
-            DataGridView1.RowHeadersWidth = 62
+            dgv.RowHeadersWidth = 62
             Dim rowNumber As Integer = 1
             For Each row As DataGridViewRow In dgv.Rows
                 ' The new-entry row is skipped, so only real records are numbered, from 1: three
