@@ -172,7 +172,6 @@ Partial Public Class Form143
                         ' Formatting with countn and parsing the text back keeps only as many
                         ' decimals as countn shows, so the stored value matches what is displayed.
                         d3 = CDbl(d3.ToString(countn))
-                        DataGridView1.Rows(ron).Cells("Column9").Value = d3
 
                         If Val(DataGridView1.Rows(ron).Cells("Column8").Value) > 0 Then
                             Dim dl3 As Decimal
@@ -183,9 +182,9 @@ Partial Public Class Form143
                             If RadioButton1.Checked Then
                                 dl3 = d3 + DataGridView1.Rows(ron).Cells("Column8").Value
                             ElseIf RadioButton3.Checked Then
-                                ' With Column8 = 100 the divisor is zero. The conversion throws,
-                                ' the empty Catch swallows it, and Column7 keeps its old value
-                                ' while Column9 has already been written.
+                                ' With Column8 = 100 the divisor is zero. The division throws
+                                ' before Column9 or Column7 is written, and the Catch passes the
+                                ' error on to the outer handler.
                                 dl3 = (d3 * 100) / (100 - (Val(DataGridView1.Rows(ron).Cells("Column8").Value)))
                             ElseIf RadioButton4.Checked Then
                                 dl3 = d3 * Val(DataGridView1.Rows(ron).Cells("Column8").Value)
@@ -198,12 +197,13 @@ Partial Public Class Form143
                             DataGridView1.Rows(ron).Cells("Column7").Value = d3
 
                         End If
+                        DataGridView1.Rows(ron).Cells("Column9").Value = d3
 
                     End If
                 Catch ex As Exception
-
+                    Throw
                 Finally
-                    ' Finally clears the guard even when the Catch swallowed an error, so basee
+                    ' Finally clears the guard even when the Catch passes an error on, so basee
                     ' never stays at 1 and later edits are not blocked.
                     basee = 0
                 End Try
@@ -1256,7 +1256,7 @@ Partial Public Class Form143
                             cell_unit_unit.Value = data_row1("unite1")
                             cell_unit_price.Value = data_row1("trem25")
 
-                        ElseIf wd3 = data_row1("unite2").ToString.Trim Or wd3 = data_row1("trem28").ToString.Trim Then
+                        ElseIf wd3 <> "" And (wd3 = data_row1("unite2").ToString.Trim Or wd3 = data_row1("trem28").ToString.Trim) Then
                             If data_row1("trem10") <> "" Then
                                 DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem10")
                             Else
@@ -1265,7 +1265,7 @@ Partial Public Class Form143
                             cell_unit_unit.Value = data_row1("unite2")
                             cell_unit_price.Value = data_row1("trem28")
 
-                        ElseIf wd3 = data_row1("unite3") Or wd3 = data_row1("trem29").ToString.Trim Then
+                        ElseIf wd3 <> "" And (wd3 = data_row1("unite3") Or wd3 = data_row1("trem29").ToString.Trim) Then
                             If data_row1("trem11").ToString.Trim <> "" Then
                                 DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem11")
                             Else
@@ -1376,7 +1376,7 @@ Partial Public Class Form143
                                 cell_unit_price.Items.Add(data_row1("trem29"))
                             End If
                             ' An empty wd3 selects unit 1. A wd3 that matches none of the three
-                            ' units sets neither Column1 nor the combo values in this branch.
+                            ' units also selects unit 1.
                             If wd3 = "" Then
                                 DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
 
@@ -1407,6 +1407,11 @@ Partial Public Class Form143
 
                                 cell_unit_unit.Value = data_row1("unite3")
                                 cell_unit_price.Value = data_row1("trem29")
+                            Else
+                                DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
+
+                                cell_unit_unit.Value = data_row1("unite1")
+                                cell_unit_price.Value = data_row1("trem25")
                             End If
                             Call get_price(data_row1("mname"), TextBox2.Text, ComboBox6.Text)
                             DataGridView1.Rows(uu).Cells("Column6").Value = data_row1("trem8")
