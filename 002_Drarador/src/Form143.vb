@@ -490,7 +490,7 @@ Partial Public Class Form143
     ''' thread that owns the text boxes meant to receive typing. It returns the handle of the
     ''' previous layout, or zero if it fails.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
     Dim pr_un1, unit_2 As Decimal
 
