@@ -155,7 +155,7 @@ Partial Public Class Form144
                     r1_n2 = r1_n1
                 Else
                     r1_n1 = data_row3.Item("taa73")
-                    If r1_n1 <> r1_n2 Then
+                    If Not ComboBox8.Items.Contains(r1_n1) Then
                         ComboBox8.Items.Add(r1_n1)
                         r1_n2 = r1_n1
                     End If
@@ -212,7 +212,7 @@ Partial Public Class Form144
                     r1_n2 = r1_n1
                 Else
                     r1_n1 = data_row3.Item("taa57")
-                    If r1_n1 <> r1_n2 Then
+                    If Not ComboBox5.Items.Contains(r1_n1) Then
                         ComboBox5.Items.Add(r1_n1)
                         r1_n2 = r1_n1
                     End If
@@ -234,7 +234,7 @@ Partial Public Class Form144
                     r1_n2 = r1_n1
                 Else
                     r1_n1 = data_row3.Item("taa75")
-                    If r1_n1 <> r1_n2 Then
+                    If Not ComboBox7.Items.Contains(r1_n1) Then
                         ComboBox7.Items.Add(r1_n1)
                         r1_n2 = r1_n1
                     End If
