@@ -421,8 +421,8 @@ Partial Public Class Form144
                 lood(zz1)
             Else
                 ' If the exact number has no header row, this falls back to a lower number. The
-                ' query has no ORDER BY, so the row taken is the last one the server returns.
-                strSQL3 = "select * from drarador012 where taa01 < @taa01 and taa28 = '" & zz2 & "' and taa88 =1"
+                ' query is ordered by taa01, so the last row taken is the nearest lower number.
+                strSQL3 = "select * from drarador012 where taa01 < @taa01 and taa28 = '" & zz2 & "' and taa88 =1 order by taa01"
                 data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                 data_adapter3.SelectCommand.Parameters.AddWithValue("@taa01", zz1)
                 data_set3 = New DataSet
