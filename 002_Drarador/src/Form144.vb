@@ -193,10 +193,10 @@ Partial Public Class Form144
             ' the source format.
             PictureBox1.Image.Save(mm, PictureBox1.Image.RawFormat)
 
-            Dim ma As Byte() = mm.GetBuffer()
+            Dim ma As Byte() = mm.ToArray()
             mm.Close()
 
-            Dim CN2 As New SqlConnection(CSUD)
+            Using CN2 As New SqlConnection(CSUD)
             Dim CMD33 As New SqlCommand
             Dim SQL33 As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             CMD33 = New SqlCommand(SQL33, CN2)
@@ -205,6 +205,7 @@ Partial Public Class Form144
             CN2.Open()
             CMD33.ExecuteNonQuery()
             CN2.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3202")
