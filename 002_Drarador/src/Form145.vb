@@ -80,6 +80,7 @@ Public Class Form145
     Dim dd1, dd2 As String
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Dim i As Integer
+        Dim bb2 As String = ""
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The grid is cleared before the warehouse check, so an empty warehouse leaves an
@@ -110,7 +111,7 @@ Public Class Form145
             data_adapter19.Fill(data_set19)
             kk19 = data_set19.Tables(0).Rows.Count - 1
 
-            ' Repeats of one invoice are skipped only when they come right after each other, so
+            ' Repeats of one invoice in one branch are skipped only when they come right after each other, so
             ' the order by bill37,bill38 decides which rows count as repeats; a repeat split by
             ' another invoice is looked up and may be listed again.
             For i = 0 To kk19
@@ -121,10 +122,12 @@ Public Class Form145
                     ' "12"; the check below compares these strings.
                     dd1 = Val(data_row19.Item("bnumber"))
                     dd2 = dd1
+                    bb2 = data_row19.Item("bill40").ToString()
                 Else
                     dd1 = Val(data_row19.Item("bnumber"))
-                    If dd1 <> dd2 Then
+                    If dd1 <> dd2 Or data_row19.Item("bill40").ToString() <> bb2 Then
                         dd2 = dd1
+                        bb2 = data_row19.Item("bill40").ToString()
                     ElseIf dd1 = dd2 Then
                         GoTo lop19
                     End If
