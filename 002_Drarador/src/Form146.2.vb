@@ -181,10 +181,6 @@ Partial Public Class Form146
                         valPQ = 0
                         For i As Integer = 0 To kk17
                             With DataGridView1
-                                ' The cost comes from the i-th drarador36 row, while the other
-                                ' cells come from the i-th billx9 row, so both result sets are
-                                ' read by the same index.
-                                data_row22 = data_set18.Tables(0).Rows(i)
                                 '----------------------------------
 
                                 .Rows(i).Cells(0).Value = data_set17.Tables(0).Rows(i)("bill941")
@@ -206,9 +202,15 @@ Partial Public Class Form146
                                 ' = 150 with bill927 = 3 gives 50. A zero quantity makes the
                                 ' division or its conversion throw, and the Catch below reports it
                                 ' instead of filling the rest of the grid.
-                                valcc = data_row22("taa44") / valAA
-                                .Rows(i).Cells(8).Value = Format(CDbl(valcc.ToString(countn)), "")
-                                .Rows(i).Cells(9).Value = data_row22("taa44")
+                                ' The cost comes from the i-th drarador36 row, while the other
+                                ' cells come from the i-th billx9 row; a line with no drarador36
+                                ' row at its index keeps its cost cells empty.
+                                If i <= kk18 Then
+                                    data_row22 = data_set18.Tables(0).Rows(i)
+                                    valcc = data_row22("taa44") / valAA
+                                    .Rows(i).Cells(8).Value = Format(CDbl(valcc.ToString(countn)), "")
+                                    .Rows(i).Cells(9).Value = data_row22("taa44")
+                                End If
 
                             End With
                         Next
