@@ -67,6 +67,7 @@ Partial Public Class Form146
                 kk12 = data_set12.Tables(0).Rows.Count - 1
                 ' A saved delivery record takes priority. Only when none exists is the form built
                 ' from the invoice lines.
+                DataGridView1.Rows.Clear()
                 If (kk12 >= 0) Then
                     ' Header values come from the last saved row, and every saved row becomes one
                     ' grid line.
@@ -158,7 +159,7 @@ Partial Public Class Form146
 
     Private Sub TextBox2_Leave(sender As Object, e As EventArgs) Handles TextBox2.Leave
         Try
-            TextBox2_KeyPress(sender, e)
+            TextBox2_KeyPress(sender, New KeyPressEventArgs(Chr(13)))
         Catch ex As Exception
 
         End Try
