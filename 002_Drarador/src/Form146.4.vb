@@ -285,8 +285,8 @@ Partial Public Class Form146
                 delet_record90("drarador35", "taa01", id_bill, "taa03", ToolStripComboBox2.Text.Trim)
                 ' Sets taa04 to "1" on the libraa01 row for this number and type.
                 update_mn("libraa01", "taa04", "1", "taa01", id_bill, "taa02", ToolStripComboBox2.Text.Trim)
-                ' delet_record90 shows its own errors and does not rethrow, so this message
-                ' appears even if that delete failed.
+                ' delet_record90 shows its own errors and rethrows, so this message and the
+                ' update above are skipped if that delete failed.
                 MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
             End If
         Catch ex As Exception
@@ -316,13 +316,14 @@ Partial Public Class Form146
         ' A Nothing value is sent as an empty string.
         objCommand.Parameters.AddWithValue("@t2", If(t2, ""))
         objCommand.Parameters.AddWithValue("@t4", If(t4, ""))
-        ' Errors are shown in a message box and swallowed, so the caller is never told the delete
+        ' Errors are shown in a message box and then rethrown, so the caller is told the delete
         ' failed.
         Try
             oCmd.Connection.Open()
             objCommand.ExecuteNonQuery()
         Catch keyEx As System.Exception
             MsgBox(keyEx.Message, MsgBoxStyle.Exclamation, "DorroRio - A1068")
+            Throw
         Finally
             ' Runs even when Open failed; Close on a connection that is not open does not throw.
             oCmd.Connection.Close()
