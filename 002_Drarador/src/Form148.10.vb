@@ -4,6 +4,7 @@ Imports System.Drawing.Printing
 Imports System.Math
 Partial Public Class Form148
     Inherits System.Windows.Forms.Form
+    Private delete_failed As Boolean
 
     ''' <summary>
     ''' Deletes one manufacturing invoice. Each billx9 row picks its stock table by bill933 ("1",
@@ -17,6 +18,14 @@ Partial Public Class Form148
             data_adapter1.Fill(data_set1) : kk1 = data_set1.Tables(0).Rows.Count - 1
             If kk1 >= 0 Then
                 Dim yes33, tt_bill_s As String
+                For i = 0 To kk1
+                    data_row1 = data_set1.Tables(0).Rows(i)
+                    If data_row1.Item("bill933").ToString() = "3" AndAlso Get_t(data_row1.Item("bill926").ToString(), 2) = Nothing Then
+                        MsgBox("عذراً الرجاء التحقق من اسم المادة ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                        Exit Sub
+                    End If
+                Next i
+                delete_failed = False
                 For i = 0 To kk1
                     data_row1 = data_set1.Tables(0).Rows(i)
                     If data_row1.Item("bill933").ToString() = "1" Then
@@ -47,8 +56,8 @@ Partial Public Class Form148
                         If name2 = Nothing Then
                             MsgBox("عذراً الرجاء التحقق من اسم المادة ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                             ' Leaving here keeps the invoice row, its daily entries and the other
-                            ' tables' rows, while rows handled earlier in the loop are already
-                            ' deleted.
+                            ' tables' rows; type-3 names are checked before the loop, so no rows
+                            ' are deleted yet.
                             Exit Sub
                         Else
                             delet_record10(name2, "bnumber", Val(ToolStripTextBox1.Text.Trim()), "bkind", "تصنيع إدخال")
@@ -61,6 +70,7 @@ Partial Public Class Form148
                 delet_record10(name2, "bnumber", Val(ToolStripTextBox1.Text.Trim()), "bkind", "فاتورة تصنيع")
                 name2 = Modify_table(data_row1.Item("bill903").ToString()) : name2 = Modify_table(name2) : name2 = Modify_table(name2)
                 delet_record10(name2, "bnumber", Val(ToolStripTextBox1.Text.Trim()), "bkind", "فاتورة تصنيع")
+                If delete_failed Then Exit Sub
                 delet_record20("billx9", "bill901", Modify_num(Val(ToolStripTextBox1.Text.Trim())))
                 ' Daily entries are matched by now_number_bill, not by the number typed in
                 ' ToolStripTextBox1, so both must refer to the same invoice when this runs.
@@ -111,6 +121,7 @@ Partial Public Class Form148
             Delete_Command.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2081")
+            delete_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
