@@ -61,13 +61,15 @@ Partial Public Class Form148
                 PictureBox1.Image = Image.FromStream(ms1)
             Else
                 ' pp1 is joined directly to the file name, so it must end with a path separator.
-                PictureBox1.Image = Image.FromFile(pp1 + "wph.jpg")
+                Dim oldImage As Image = PictureBox1.Image
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 + "wph.jpg")))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
             Dim ms As New MemoryStream
             ' Saving in the image's own RawFormat keeps the stored bytes in the source encoding,
             ' whether it came from the database or the file.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim ms3 As Byte() = ms.GetBuffer
+            Dim ms3 As Byte() = ms.ToArray()
             ms.Close()
             Dim conn As SqlConnection = _
 new SqlConnection(CSUD), _
@@ -75,9 +77,12 @@ new SqlConnection(CSUD), _
             Dim sql = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim cmd2 As SqlCommand = New SqlCommand(sql, conn)
             cmd2.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = ms3
-            conn.Open()
-            cmd2.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                cmd2.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1066")
         End Try
