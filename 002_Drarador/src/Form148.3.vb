@@ -133,7 +133,10 @@ Partial Public Class Form148
 
             ' If drarador026 is empty, Load ends here. ComboBox4 stays unfilled and no bill is
             ' opened.
-            If kk1 < 0 Then Exit Sub
+            If kk1 < 0 Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             For i = 0 To kk1
 
@@ -167,7 +170,10 @@ Partial Public Class Form148
             kk1 = data_set1.Tables(0).Rows.Count - 1
 
             ' If drarador029 is empty, Load ends here and no bill is opened.
-            If kk1 < 0 Then Exit Sub
+            If kk1 < 0 Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             For i = 0 To kk1
 
@@ -199,6 +205,8 @@ Partial Public Class Form148
             End If
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+
+            Me.Cursor = Cursors.Default
 
             Call MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2010")
 
