@@ -91,7 +91,7 @@ Partial Public Class Form148
             data_adapter35.Fill(data_set35)
             kk35 = data_set35.Tables(0).Rows.Count - 1
             If kk35 >= 0 Then
-                data_row35 = data_set35.Tables(0).Rows(2)
+                data_row35 = data_set35.Tables(0).Rows(0)
 
                 mmmna35 = data_row35.Item("taa05")
 
@@ -214,6 +214,7 @@ Partial Public Class Form148
                 End If
             Next i1
             ctban = "غير متوفر الكمية"
+            Return ctban
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3216")
