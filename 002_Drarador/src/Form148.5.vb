@@ -100,7 +100,7 @@ Partial Public Class Form148
 
         ' The current column decides the direction: 4 recalculates amount from unit price, 5
         ' recalculates unit price from amount, and any other column changes neither.
-        zx = DataGridView4.CurrentCell.ColumnIndex()
+        zx = If(DataGridView4.CurrentCell Is Nothing, -1, DataGridView4.CurrentCell.ColumnIndex())
 
         tot4 = 0
         For li1 = 0 To cr14
