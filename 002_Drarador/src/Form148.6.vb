@@ -87,9 +87,11 @@ Partial Public Class Form148
                         Call refdata()
                         Exit Sub
                     Else
-                        ' The row advances and the ticks are cleared, so the next click writes
-                        ' into a fresh row and does not repeat these items.
-                        mow_data1_row = mow_data1_row + 1
+                        ' The row advances when an item was written, and the ticks are cleared,
+                        ' so the next click writes into a fresh row and does not repeat these items.
+                        If kk11 = 0 Then
+                            mow_data1_row = mow_data1_row + 1
+                        End If
                         For i = 0 To ListView1.Items.Count - 1
                             ListView1.Items(i).Checked = False
                         Next
@@ -133,7 +135,9 @@ Partial Public Class Form148
                         Call refdata()
                         Exit Sub
                     Else
-                        mow_data1_row = mow_data1_row + 1
+                        If kk11 = 0 Then
+                            mow_data1_row = mow_data1_row + 1
+                        End If
                         For i = 0 To ListView1.Items.Count - 1
                             ListView1.Items(i).Checked = False
                         Next
@@ -278,6 +282,7 @@ Partial Public Class Form148
                 If lap1 = 0 Then
                     lap1 = 1
                 End If
+                Exit Sub
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A2190")
@@ -333,12 +338,14 @@ Partial Public Class Form148
                     End If
                     DataGridView4(3, mow_data1_row).Value = data_row11("unite1")
 
-                    ' An empty, zero or negative price clears both price and total to 0. This runs
-                    ' before the branch below. So editing the total on a row without a price gives
-                    ' a price of 0, because the total has already been cleared.
+                    ' An empty, zero or negative price is set to 0. This runs before the branch
+                    ' below. The total is cleared too, unless the total is being edited, so the
+                    ' branch below can derive the price from it.
                     If Val(DataGridView4(4, mow_data1_row).Value) <= 0 Then
                         DataGridView4(4, mow_data1_row).Value = 0
-                        DataGridView4(5, mow_data1_row).Value = 0
+                        If zx <> 5 Then
+                            DataGridView4(5, mow_data1_row).Value = 0
+                        End If
                     End If
 
                     ' Only columns 4 and 5 trigger a recalculation. Editing any other column
@@ -370,7 +377,9 @@ Partial Public Class Form148
                     Call refdata()
                     Exit Sub
                 Else
-                    mow_data1_row = mow_data1_row + 1
+                    If kk11 = 0 Then
+                        mow_data1_row = mow_data1_row + 1
+                    End If
                     For i = 0 To ListView1.Items.Count - 1
                         ListView1.Items(i).Checked = False
                     Next
@@ -396,7 +405,9 @@ Partial Public Class Form148
 
                             If Val(DataGridView4(4, mow_data1_row).Value) <= 0 Then
                                 DataGridView4(4, mow_data1_row).Value = 0
-                                DataGridView4(5, mow_data1_row).Value = 0
+                                If zx <> 5 Then
+                                    DataGridView4(5, mow_data1_row).Value = 0
+                                End If
                             End If
 
                             If zx = 4 Then
@@ -425,7 +436,9 @@ Partial Public Class Form148
                     Call refdata()
                     Exit Sub
                 Else
-                    mow_data1_row = mow_data1_row + 1
+                    If kk11 = 0 Then
+                        mow_data1_row = mow_data1_row + 1
+                    End If
                     For i = 0 To ListView1.Items.Count - 1
                         ListView1.Items(i).Checked = False
                     Next
