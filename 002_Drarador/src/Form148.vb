@@ -236,6 +236,6 @@ Partial Public Class Form148
     ''' ActivateKeyboardLayout changes the input language of the calling thread and returns the
     ''' previous layout handle, or zero if the call fails.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
 End Class
