@@ -147,6 +147,8 @@ Partial Public Class Form149
                     ' place. Each delete and insert opens its own connection and only shows its
                     ' error, so the steps after a failed one still run.
                     delet_record4("drarador012", "taa01", snnb, "taa88", "2")
+                    delet_record4("drarador012", "taa01", snnb, "taa28", "شروط")
+                    delet_record4("drarador012", "taa01", snnb, "taa28", "ملاحظات")
                     insert_record_drarador012("drarador012", snnb, Me.ComboBox1.Text.Trim, Me.ComboBox2.Text.Trim, Me.ComboBox3.Text.Trim, Me.TextBox2.Text.Trim, Me.TextBox1.Text.Trim, "", "", "", Me.TextBox5.Text.Trim, 0, "", "", datese2, datese1, "", Me.TextBox19.Text.Trim, Me.Label27.Text, 0, "", 0, "", "", "", "", "", Me.ToolStripLabel4.Text, "رأس", datese3, "", "", "", datese4, "", "", "", 0, "", "", "", "", vda, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Me.ComboBox5.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "0", Me.ComboBox8.Text.Trim, Me.TextBox4.Text.Trim, "", Me.TextBox8.Text.Trim, datese5, "", "", "", "", "", "", "", "", "", "", 2, 0, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                     Me.DataGridView1.EndEdit()
                     lap_datagridveiw1()
@@ -335,7 +337,7 @@ Partial Public Class Form149
             Else
                 ' When no header has this exact number, a header with a lower number is loaded
                 ' instead. If there is none, nothing loads and no message is shown.
-                strSQL3 = "select * from drarador012 where taa01 < @taa01 and taa28 = '" & ty1 & "' and taa88 =2"
+                strSQL3 = "select * from drarador012 where taa01 < @taa01 and taa28 = '" & ty1 & "' and taa88 =2 order by taa01"
                 data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                 data_adapter3.SelectCommand.Parameters.AddWithValue("@taa01", tn1)
                 data_set3 = New DataSet
