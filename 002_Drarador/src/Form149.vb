@@ -327,6 +327,7 @@ Partial Public Class Form149
             Dim kk5 As Integer = data_set4.Tables(0).Rows.Count - 1
             ' kk5 = 0 means exactly one matching row. No match, or several matches, falls back to
             ' wph.jpg under pp1.
+            Dim oldImage As Image = PictureBox1.Image
             If kk5 = 0 Then
                 Dim bb2() As Byte = data_set4.Tables(0).Rows(kk5).Item("photo")
                 ' ms2 is left open because GDI+ keeps reading from the stream for as long as the
@@ -336,13 +337,14 @@ Partial Public Class Form149
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
             Dim bs As New IO.MemoryStream()
             ' Re-encoded in the image's own format, so a stored photo and the fallback file reach
             ' hamzaphp the same way.
             PictureBox1.Image.Save(bs, PictureBox1.Image.RawFormat)
-            Dim data() As Byte = bs.GetBuffer
+            Dim data() As Byte = bs.ToArray()
             bs.Close()
-            Dim Conn As New SqlConnection(CSUD)
+            Using Conn As New SqlConnection(CSUD)
             Dim Cmd As New SqlCommand
             Dim Sql As String
             Sql = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -353,6 +355,7 @@ Partial Public Class Form149
             Conn.Open()
             cmdsql.ExecuteNonQuery()
             Conn.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3202")
         End Try
