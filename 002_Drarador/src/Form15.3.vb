@@ -84,7 +84,7 @@ Partial Public Class Form15
                     ElseIf data_row3.Item("unite") = nune2 Then
                         If ii = 0 Then
                             qqq = data_row3.Item("a_out")
-                            sss = data_row3.Item("ppu") * su1
+                            sss = data_row3.Item("ppu") / su1
                             mmm = sss
                         Else
                             mmm1 = (qqq * sss) + (data_row3.Item("a_out") * (data_row3.Item("ppu") / su1))
@@ -95,7 +95,7 @@ Partial Public Class Form15
                     ElseIf data_row3.Item("unite") = nune3 Then
                         If ii = 0 Then
                             qqq = data_row3.Item("a_out")
-                            sss = data_row3.Item("ppu") * su2
+                            sss = data_row3.Item("ppu") / su2
                             mmm = sss
                         Else
                             mmm1 = (qqq * sss) + (data_row3.Item("a_out") * (data_row3.Item("ppu") / su2))
@@ -121,8 +121,10 @@ Partial Public Class Form15
                         data_set4 = New DataSet
                         data_adapter4.Fill(data_set4)
                         kk4 = data_set4.Tables(0).Rows.Count - 1
-                        data_row4 = data_set4.Tables(0).Rows(kk4)
-                        mmm = data_row4.Item("ppu")
+                        If kk4 >= 0 Then
+                            data_row4 = data_set4.Tables(0).Rows(kk4)
+                            mmm = data_row4.Item("ppu")
+                        End If
                     End If
                 ElseIf sser = "وسطي التكلفة" Then
                     ki = "شراء نقدي"
@@ -258,6 +260,7 @@ Partial Public Class Form15
             End If
             qq = 0
             hasm = 0
+            mmm = 0
             For ii = 0 To kk01
                 data_row01 = data_set01.Tables(0).Rows(ii)
                 If ii = 0 Then
@@ -300,8 +303,10 @@ Partial Public Class Form15
                         data_set4 = New DataSet
                         data_adapter4.Fill(data_set4)
                         kk4 = data_set4.Tables(0).Rows.Count - 1
-                        data_row4 = data_set4.Tables(0).Rows(kk4)
-                        mmm = data_row4.Item("ppu")
+                        If kk4 >= 0 Then
+                            data_row4 = data_set4.Tables(0).Rows(kk4)
+                            mmm = data_row4.Item("ppu")
+                        End If
                     End If
                 ElseIf sser = "وسطي التكلفة" Then
                     ki = "شراء نقدي"
