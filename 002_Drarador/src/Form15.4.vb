@@ -438,11 +438,11 @@ Partial Public Class Form15
             Dim zzl1 As Integer
             Dim t2 As String
             Dim data_set As New DataSet
-            ListBox1.Items.Clear()
             t2 = TextBox1.Text.Trim
             If t2 = "" And ListBox9.Visible = False Then
                 Exit Sub
             End If
+            ListBox1.Items.Clear()
             strSQL = "select * from treetable where acom like '%' + @t + '%' AND cchek = 1 order by aname asc"
             data_adapter = New SqlClient.SqlDataAdapter(strSQL, CSUD)
             data_adapter.SelectCommand.Parameters.AddWithValue("@t", t2)
