@@ -32,6 +32,7 @@ Partial Public Class Form15
             acc = TextBox1.Text.Trim
             mat = TextBox2.Text.Trim
             mg = TextBox4.Text.Trim
+            acoex = 0
             If accm <> "" Then
                 Call acount_exist(accm)
             End If
@@ -83,7 +84,7 @@ Partial Public Class Form15
                 Call salse_rep8()
             ElseIf accm = "" And acc = "" And mg = "" And mat <> "" Then
                 Call salse_rep9()
-            ElseIf accm <> "" And acc = "" And mg = "" And mat = "" Then
+            ElseIf accm = "" And acc = "" And mg = "" And mat = "" Then
                 Call salse_rep1()
             End If
             strSQL5 = "select * from roro  "
