@@ -53,6 +53,7 @@ Public Class Form150
     Dim SER1 As Integer
     Dim ro_1 As Integer
     Dim ne_n As String
+    Dim sav_err As Boolean
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         Try
             Dim cod1 As String
@@ -78,9 +79,8 @@ Public Class Form150
 
                 End If
             Next
-            ' Edit mode is set after the loop on every selection change, including one that leaves
-            ' nothing selected.
-            ne_n = "o"
+            ' Edit mode is set after the loop only when a record is selected.
+            If Me.ListView1.SelectedItems.Count > 0 Then ne_n = "o"
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3081")
         End Try
@@ -101,6 +101,7 @@ Public Class Form150
                 ' then.
                 If useid = 2 Then Exit Sub
                 insert_record15("drarador029", TextBox1.Text.Trim, TextBox2.Text.Trim, "0", "", "", "", "", "", "", "", "", "", "", "", "")
+                If sav_err Then Exit Sub
                 ' After an insert the fields are cleared and the form stays in new-record mode.
                 ToolStripButton1_Click(sender, e)
             ElseIf ne_n = "o" Then
@@ -182,6 +183,7 @@ Public Class Form150
         ' order; their count and order must match it.
         Dim strSQL As String = "insert into " & table_name & " values ( " &
                                "@t1,@t2,@t3,@t4,@t5,@t6,@t7,@t8,@t9,@t10,@t11,@t12,@t13,@t14,@t15)"
+        sav_err = False
         Dim xCmd As New SqlCommand(strSQL, oCmd.Connection)
         Dim vals() As String = {t1, t2, t3, t4, t5, t6, t7, t8, t9, t10, t11, t12, t13, t14, t15}
         For i = 0 To vals.Length - 1
@@ -191,6 +193,7 @@ Public Class Form150
             oCmd.Connection.Open()
             xCmd.ExecuteNonQuery()
         Catch ex As Exception
+            sav_err = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3123")
         Finally
             oCmd.Connection.Close()
@@ -219,6 +222,7 @@ Public Class Form150
         ' ert is the Arabic name of the last selected record, so every row with that name is
         ' deleted.
         delet_record90("drarador029", "taa01", ert)
+        ToolStripButton1_Click(sender, e)
         lod_view()
     End Sub
     Sub delet_record90(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
