@@ -248,9 +248,9 @@ Partial Public Class Form151
         If e.KeyChar = Chr(27) Then
 
 
-            If ListView1.Visible = True Then
+            If ListView2.Visible = True Then
 
-                ListView1.Visible = False
+                ListView2.Visible = False
 
 
             End If
