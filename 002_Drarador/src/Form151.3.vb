@@ -27,9 +27,7 @@ Partial Public Class Form151
             Dim WebBrowser1 As New WebBrowser
             Dim WebBrowser11 As New WebBrowser
             Dim WebBrowser2 As New WebBrowser
-            Dim WebBrowser22 As New WebBrowser
             Dim WB_23 As New WebBrowser
-            Dim WB_74 As New WebBrowser
             Dim WebBrowser62 As New WebBrowser
 
             Dim mi As String = Now.Minute
@@ -59,6 +57,7 @@ Partial Public Class Form151
             u8 = Conv_Uni_hex(TextBox5.Text.Trim)
             '-------------
             smsurl = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name + "&mobile=" + m1 + "&message=" + u8 + ""
+            Release_when_done(WebBrowser1)
             WebBrowser1.Navigate(smsurl)
             txt_sms_l1 = TextBox5.Text.Trim.Length
             ' Length is counted in parts of 70 characters, rounded up. For example, 150 characters
@@ -97,6 +96,7 @@ Partial Public Class Form151
                 '-------------ارسال الرسالة الى 
                 '1)الدعم
                 smsurl = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name + "&mobile=" + m1 + "&message=" + u8 + ""
+                Release_when_done(WebBrowser11)
                 WebBrowser11.Navigate(smsurl)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -120,12 +120,15 @@ Partial Public Class Form151
 
 
                 Insert_record1_1(acc_num1, "1", miladi_date, m1, TextBox5.Text.Trim, m4, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
+            Else
+                WebBrowser11.Dispose()
             End If
             If bas737 = "1" Then
                 m1 = bas734 + bas735
                 '-------------ارسال الرسالة الى 
                 '1)الدعم
                 smsurl = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name + "&mobile=" + m1 + "&message=" + u8 + ""
+                Release_when_done(WB_23)
                 WB_23.Navigate(smsurl)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -149,6 +152,8 @@ Partial Public Class Form151
 
 
                 Insert_record1_1(acc_num1, "1", miladi_date, m1, TextBox5.Text.Trim, m4, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
+            Else
+                WB_23.Dispose()
             End If
             '----------------
             If CheckBox1.Checked = True Then
@@ -183,6 +188,7 @@ Partial Public Class Form151
                 u8 = Conv_Uni_hex(TextBox5.Text.Trim)
                 '-------------
                 smsurl = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name + "&mobile=" + m1 + "&message=" + u8 + ""
+                Release_when_done(WebBrowser2)
                 WebBrowser2.Navigate(smsurl)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -227,6 +233,7 @@ Partial Public Class Form151
                     u8 = Conv_Uni_hex(TextBox5.Text.Trim)
                     '-------------
                     smsurl = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name + "&mobile=" + m1 + "&message=" + u8 + ""
+                    Release_when_done(WebBrowser62)
                     WebBrowser62.Navigate(smsurl)
                     txt_sms_l1 = TextBox5.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -251,14 +258,23 @@ Partial Public Class Form151
 
 
                     Insert_record1_1(acc_num1, "1", miladi_date, m1, TextBox5.Text.Trim, m4, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
+                Else
+                    WebBrowser62.Dispose()
                 End If
                 '=============================================================
+            Else
+                WebBrowser2.Dispose()
+                WebBrowser62.Dispose()
             End If
 
         Catch ex As Exception
 
         End Try
 
+    End Sub
+
+    Private Sub Release_when_done(ByVal wb As WebBrowser)
+        AddHandler wb.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) wb.BeginInvoke(New MethodInvoker(AddressOf wb.Dispose))
     End Sub
 #End Region
 
