@@ -126,11 +126,11 @@ Partial Public Class Form151
                 If Label29.Text = "السعودية" Then
                     ' Val turns the digits into a number, which drops leading zeros: "0501234567"
                     ' becomes 501234567 and the result is "966501234567". The Syrian branch
-                    ' appends the text as typed, zeros included.
+                    ' drops leading zeros the same way.
                     num1 = "966" & Val(TextBox7.Text.Trim)
                 Else
                     If Label29.Text = "سوريا" Then
-                        num1 = "963" + TextBox7.Text.Trim
+                        num1 = "963" & Val(TextBox7.Text.Trim)
                     End If
                 End If
 
@@ -189,7 +189,7 @@ Partial Public Class Form151
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "تنبيه")
         End Try
     End Sub
 End Class
