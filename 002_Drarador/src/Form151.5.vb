@@ -2,9 +2,12 @@ Imports System.Data.SqlClient
 Partial Public Class Form151
     Inherits System.Windows.Forms.Form
 
+    Private rec_insert_failed As Boolean
+    Private rec_delete_failed As Boolean
+
     Sub smms3()
 
-        ' Any exception ends the remaining sends without a message. Texts already started and rows
+        ' Any exception ends the remaining sends and shows its message. Texts already started and rows
         ' already logged stay.
         Try
 
@@ -43,6 +46,7 @@ Partial Public Class Form151
             ' was started, not that the gateway accepted it. Each send uses its own WebBrowser so
             ' a later Navigate does not cancel an earlier one still loading.
             wb.Navigate(url)
+            Release_when_done(wb)
             txt_sms_l1 = TextBox5.Text.Trim.Length
 
             ' Parts are counted at 70 characters each on the trimmed text that is sent, the same
@@ -71,6 +75,7 @@ Partial Public Class Form151
                 bd = bas244 & rbnumshow
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & tt_date_1 & "&mobile=" & bd & "&message=" & tt2 & ""
                 wb1.Navigate(url)
+                Release_when_done(wb1)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
                 txt_sms_l = Math.Ceiling(txt_sms_l1)
@@ -92,6 +97,7 @@ Partial Public Class Form151
                 bd = bas734 & bas735
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & tt_date_1 & "&mobile=" & bd & "&message=" & tt2 & ""
                 wb2.Navigate(url)
+                Release_when_done(wb2)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
                 txt_sms_l = Math.Ceiling(txt_sms_l1)
@@ -120,11 +126,11 @@ Partial Public Class Form151
 
 
                 ' Val drops a leading zero, so a local number typed as 05... is sent as 9665....
-                ' The Syria branch here keeps the text as typed.
+                ' The Syria branch drops it the same way.
                 If Label29.Text = "السعودية" Then
                     bd = "966" & Val(TextBox7.Text.Trim)
                 ElseIf Label29.Text = "سوريا" Then
-                    bd = "963" & TextBox7.Text.Trim
+                    bd = "963" & Val(TextBox7.Text.Trim)
                 End If
 
                 Dim tt1 As String
@@ -132,6 +138,7 @@ Partial Public Class Form151
                 tt1 = Conv_Uni_hex(TextBox5.Text.Trim)
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & tt_date_1 & "&mobile=" & bd & "&message=" & tt1 & ""
                 WC.Navigate(url)
+                Release_when_done(WC)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
                 txt_sms_l = Math.Ceiling(txt_sms_l1)
@@ -160,6 +167,7 @@ Partial Public Class Form151
                     tt1 = Conv_Uni_hex(TextBox5.Text.Trim)
                     url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & tt_date_1 & "&mobile=" & bd & "&message=" & tt1 & ""
                     wc3.Navigate(url)
+                    Release_when_done(wc3)
                     txt_sms_l1 = TextBox5.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
                     txt_sms_l = Math.Ceiling(txt_sms_l1)
@@ -181,6 +189,7 @@ Partial Public Class Form151
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "تنبيه")
         End Try
 
     End Sub
@@ -314,7 +323,9 @@ Partial Public Class Form151
             ' Slot 23 is written as "1" for a new card. updatee writes case_open there and also
             ' fills slot 30 with user_name, which stays empty here.
             Call insert_record001("libraa03", hh, dtt1, ToolStripLabel4.Text, TextBox1.Text.Trim, dtt2, TextBox2.Text.Trim, TextBox7.Text.Trim, ComboBox1.Text, TextBox6.Text.Trim, TextBox3.Text.Trim, Label1.Text, Label16.Text, Label9.Text, Label21.Text, Label15.Text, Label19.Text, Label37.Text, ComboBox2.Text, dtt4, dtt5, dtt6, ComboBox3.Text, "1", Label29.Text, Label34.Text, Label32.Text, Label35.Text, Label38.Text, ComboBox4.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            If Not rec_insert_failed Then
+                MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4208")
         End Try
@@ -327,6 +338,7 @@ Partial Public Class Form151
         oCmd.Connection = New SqlClient.SqlConnection(CSUD)
 
         Dim xxx As New SqlClient.SqlCommand("", oCmd.Connection)
+        rec_insert_failed = False
         Try
             oCmd.Connection.Open()
 
@@ -342,6 +354,7 @@ Partial Public Class Form151
             xxx.CommandText = "insert into " + table_name + " values ( " & String.Join(",", names) & ")"
             xxx.ExecuteNonQuery()
         Catch ex As Exception
+            rec_insert_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
         Finally
             oCmd.Connection.Close()
@@ -354,7 +367,9 @@ Partial Public Class Form151
             ' under the same key, so every column is rewritten from the form.
             Call delet_record1("libraa03", "taa01", t1)
             Call insert_record001("libraa03", t1, dtt1, ToolStripLabel4.Text, TextBox1.Text.Trim, dtt2, TextBox2.Text.Trim, TextBox7.Text.Trim, ComboBox1.Text, TextBox6.Text.Trim, TextBox3.Text.Trim, Label1.Text, Label16.Text, Label9.Text, Label21.Text, Label15.Text, Label19.Text, Label37.Text, ComboBox2.Text, dtt4, dtt5, dtt6, ComboBox3.Text, case_open, Label29.Text, Label34.Text, Label32.Text, Label35.Text, Label38.Text, ComboBox4.Text.Trim, user_name, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            If Not rec_delete_failed And Not rec_insert_failed Then
+                MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
 
         Catch ex As Exception
             'ِاشعار
@@ -374,12 +389,14 @@ Partial Public Class Form151
         Dim kmd1 As SqlClient.SqlCommand
         kmd1 = New SqlClient.SqlCommand(cmd1, oCmd.Connection)
         kmd1.Parameters.AddWithValue("@t2", If(t2, ""))
+        rec_delete_failed = False
 
         Try
             oCmd.Connection.Open()
             kmd1.ExecuteNonQuery()
 
         Catch ex As Exception
+            rec_delete_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4210")
         Finally
             oCmd.Connection.Close()
