@@ -419,7 +419,7 @@ Partial Public Class Form152
                 End If
 
                 Sppr(i, kk1)
-                ProgressBar1.Value = 80 + ppr * 20 / 100
+                ProgressBar1.Value = 80 + ppr * 10 / 100
                 Application.DoEvents()
             Next
 
