@@ -73,6 +73,7 @@ Partial Public Class Form153
           rr = command.ExecuteScalar
         Catch ex As Exception
           MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4449")
+          Exit Sub
         Finally
           connection.Close()
         End Try
