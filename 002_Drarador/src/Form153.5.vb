@@ -291,9 +291,9 @@ Partial Public Class Form153
 
                             If t5 = "" Then
 
-                                strSQL12 = "select * from daily WHERE acount1 = @t1 and debt = @decm and credit = @t7 and mony = @t4 and daily8 = @t3 and daily13 = @t9 or acount1 = @t1 and debt = @t6 and credit = @t7 and bkind = @acc_name and daily8 = @t3 and daily13 = @t9"
+                                strSQL12 = "select * from daily WHERE acount1 = @t1 and debt = @decm and credit = @t7 and mony = @t4 and daily8 = @t3 and daily13 = @t9 or acount1 = @t1 and debt = @decm and credit = @t7 and bkind = @acc_name and daily8 = @t3 and daily13 = @t9"
                             Else
-                                strSQL12 = "select * from daily WHERE acount1 = @t1 and debt = @decm and credit = @t7 and mony = @t4 and daily8 = @t3 and daily10 = @t5 and daily13 = @t9 or acount1 = @t1 and debt = @t6 and credit = @t7 and bkind = @acc_name and daily8 = @t3 and daily10 = @t5 and daily13 = @t9"
+                                strSQL12 = "select * from daily WHERE acount1 = @t1 and debt = @decm and credit = @t7 and mony = @t4 and daily8 = @t3 and daily10 = @t5 and daily13 = @t9 or acount1 = @t1 and debt = @decm and credit = @t7 and bkind = @acc_name and daily8 = @t3 and daily10 = @t5 and daily13 = @t9"
                             End If
                             data_adapter12 = New SqlClient.SqlDataAdapter(strSQL12, CSUD)
                             data_adapter12.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -333,6 +333,8 @@ Partial Public Class Form153
                             End If
 
                         ElseIf t4 = "يومية" Then
+
+                            decm = Val(t7)
 
 
                             If t5 = "" Then
