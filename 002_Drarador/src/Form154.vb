@@ -350,6 +350,7 @@ Public Class Form154
             Label10.Text = ""
             ' A cleared form always saves as a new card.
             now_count = "n"
+            bba = nnb
 
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A4015")
@@ -487,8 +488,9 @@ Public Class Form154
             oCmd.Connection.Open()
             ocmd1.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are reported here and not rethrown to the caller.
+            ' Errors are reported here and then rethrown to the caller.
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A4031")
+            Throw
         Finally
             ' The connection is closed in Finally whether or not the command ran.
             oCmd.Connection.Close()
@@ -543,6 +545,8 @@ Public Class Form154
                 Label32.Text = data_row4.Item("taa192")
                 Label10.Text = data_row4.Item("taa06")
 
+            Else
+                Exit Sub
             End If
             ' The contract search takes drarador012 rows for this property whose taa28 equals cont
             ' and whose taa88 is 0.
@@ -645,8 +649,9 @@ Public Class Form154
                 ' A card number with no active row becomes a new card on save.
                 now_count = "n"
                 ToolStripLabel5.Visible = True
-                ' bba takes the typed number, so delete targets that number even though no card
-                ' was found.
+                ' bba takes the requested number shown in the box, so delete targets that number
+                ' even though no card was found.
+                ToolStripTextBox1.Text = t2
                 bba = ToolStripTextBox1.Text
 
                 ComboBox1.Items.Clear()
@@ -686,7 +691,7 @@ Public Class Form154
                 For k As Integer = 0 To kk4
                     data_row4 = data_set4.Tables(0).Rows(k)
 
-                    ComboBox5.Items.Add(data_row4.Item("taa02"))
+                    ComboBox5.Items.Add(data_row4.Item("taa01"))
                 Next
                 ComboBox5.Text = ""
                 ComboBox7.Items.Clear()
@@ -744,7 +749,7 @@ Public Class Form154
             If del_ms <> DialogResult.OK Then
                 Exit Sub
             End If
-            ' Deletes by bba, the number of the last card loaded.
+            ' Deletes by bba, the number of the card on screen.
             delet_record4("drarador32", "taa01", bba)
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A4020")
@@ -822,6 +827,7 @@ Public Class Form154
                 max = data_row2.Item("taa01")
             Else
                 ToolStripButton1_Click(sender, e)
+                Exit Sub
             End If
 
             If C2 > max Then
@@ -897,6 +903,7 @@ Public Class Form154
             ocmd1.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A4025")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
