@@ -148,7 +148,7 @@ Public Class Form155
                 DataGridView2(6, jjj).Value = usc3
                 DataGridView2(7, jjj).Value = usc4
                 '
-                Dim wdc, dfn2 As String
+                Dim wdc As String = "", dfn2 As String = ""
                 ' taa152 picks the rent period and its amount column: 0 yearly taa151, 1 monthly
                 ' taa150, 2 weekly taa149, 3 daily taa148. Any other value leaves both cells
                 ' empty.
