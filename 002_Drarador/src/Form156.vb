@@ -531,7 +531,7 @@ Public Class Form156
             Dim MemoryStr As New MemoryStream()
             ' The image is saved in its own raw format before being written to the database.
             PictureBox1.Image.Save(MemoryStr, PictureBox1.Image.RawFormat)
-            Dim Byte_Img As Byte() = MemoryStr.GetBuffer()
+            Dim Byte_Img As Byte() = MemoryStr.ToArray()
             MemoryStr.Close()
             Dim ConnStr As New SqlConnection(CSUD)
             Dim SqlComm As New SqlCommand()
@@ -539,8 +539,11 @@ Public Class Form156
             Dim CMD As New SqlCommand(SqlQuery, ConnStr)
             CMD.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = Byte_Img
             ConnStr.Open()
-            CMD.ExecuteNonQuery()
-            ConnStr.Close()
+            Try
+                CMD.ExecuteNonQuery()
+            Finally
+                ConnStr.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1062")
