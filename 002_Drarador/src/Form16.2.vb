@@ -99,19 +99,19 @@ Partial Public Class Form16
                     End If
                 ElseIf tas1 <> "" And tas2 <> "" And tas3 = "" Then
                     If RadioButton1.Checked = True Then
-                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas2 order by dedate ,orderz"
+                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and (dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas2) order by dedate ,orderz"
                     ElseIf RadioButton2.Checked = True Then
-                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas2 order by dedate ,orderz"
+                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and (dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas2) order by dedate ,orderz"
                     ElseIf RadioButton3.Checked = True Then
-                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and dedate < @strtdate and acunt1 = @tas1 or dedate < @strtdate and acunt1 = @tas2 order by dedate ,orderz"
+                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and (dedate < @strtdate and acunt1 = @tas1 or dedate < @strtdate and acunt1 = @tas2) order by dedate ,orderz"
                     End If
                 ElseIf tas1 <> "" And tas2 <> "" And tas3 <> "" Then
                     If RadioButton1.Checked = True Then
-                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas2 or dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas3 order by dedate ,orderz"
+                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and (dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas2 or dedate < @strtdate and credit = " + "0" + " and acunt1 = @tas3) order by dedate ,orderz"
                     ElseIf RadioButton2.Checked = True Then
-                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas2 or dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas3 order by dedate ,orderz"
+                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and (dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas1 or dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas2 or dedate < @strtdate and debt = " + "0" + " and acunt1 = @tas3) order by dedate ,orderz"
                     ElseIf RadioButton3.Checked = True Then
-                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and dedate < @strtdate and acunt1 = @tas1 or dedate < @strtdate and acunt1 = @tas2 or dedate < @strtdate and acunt1 = @tas3 order by dedate ,orderz"
+                        strSQL21 = "select * from " + aco + " WHERE acunt16=@user_name and (dedate < @strtdate and acunt1 = @tas1 or dedate < @strtdate and acunt1 = @tas2 or dedate < @strtdate and acunt1 = @tas3) order by dedate ,orderz"
                     End If
                 End If
 
