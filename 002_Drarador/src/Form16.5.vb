@@ -574,6 +574,7 @@ Partial Public Class Form16
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             ' The stored image is used only when exactly one row matches r_photo. Otherwise the
             ' image is loaded from wph.jpg under pp1.
             If kk = 0 Then
@@ -587,14 +588,15 @@ Partial Public Class Form16
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
 
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
 
             Dim mstream1 As New System.IO.MemoryStream()
             ' RawFormat saves the image in the format it was loaded in.
             PictureBox1.Image.Save(mstream1, PictureBox1.Image.RawFormat)
-            Dim arrImage() As Byte = mstream1.GetBuffer
+            Dim arrImage() As Byte = mstream1.ToArray()
             mstream1.Close()
 
-            Dim connection As New SqlConnection(CSUD)
+            Using connection As New SqlConnection(CSUD)
             Dim command As New SqlCommand()
             Dim sql As String
 
@@ -604,6 +606,7 @@ Partial Public Class Form16
             connection.Open()
             cmd.ExecuteNonQuery()
             connection.Close()
+            End Using
 
         Catch ex As Exception
 
