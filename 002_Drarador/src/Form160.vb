@@ -159,6 +159,8 @@ Public Class Form160
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         Try
             ComboBox3.Items.Clear()
+            ComboBox4.Items.Clear()
+            ComboBox5.Items.Clear()
             strSQL1 = "select * from qq2 where taa02 = @p1 and taa03 = @p2 and taa12 =4 order by taa04"
             data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@p1", ComboBox1.Text.Trim)
@@ -179,6 +181,7 @@ Public Class Form160
     Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
         Try
             ComboBox4.Items.Clear()
+            ComboBox5.Items.Clear()
             strSQL1 = "select * from qq2 where taa02 = @p1 and taa03 = @p2 and taa04 = @p3 and taa12 =5 order by taa05"
             data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@p1", ComboBox1.Text.Trim)
@@ -306,10 +309,10 @@ Public Class Form160
                     If data_row1.Item("taa53") > "0" Then
                         Call insert_record11("bshow1", data_row1.Item("taa34"), data_row1.Item("taa53"), 0, "اشتراك بالماء دفعة ثانية", 0, "عقد عقاري", data_row1.Item("taa01"), "02", "", "", "", "")
                     End If
-                    If data_row1.Item("taa65") > "0" Then
+                    If data_row1.Item("taa67") > "0" Then
                         Call insert_record11("bshow1", data_row1.Item("taa34"), data_row1.Item("taa67"), 0, "اشتراك بالكهرباء دفعة ثانية", 0, "عقد عقاري", data_row1.Item("taa01"), "03", "", "", "", "")
                     End If
-                    If data_row1.Item("taa40") > "0" Then
+                    If data_row1.Item("taa54") > "0" Then
                         Call insert_record11("bshow1", data_row1.Item("taa34"), data_row1.Item("taa54"), 0, "اجرة السعي دفعة ثانية", 0, "عقد عقاري", data_row1.Item("taa01"), "04", "", "", "", "")
                     End If
                 End If
@@ -516,6 +519,7 @@ Public Class Form160
             Dim rowsCount As Integer = data_set4.Tables(0).Rows.Count - 1
             ' rowsCount is the last index, so 0 means exactly one image matched the title. With
             ' none or several matches, the fixed wph.jpg from pp1 is used instead.
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             If rowsCount = 0 Then
                 Dim bb() As Byte = data_set4.Tables(0).Rows(rowsCount).Item("photo")
                 Dim bb1 As MemoryStream = New MemoryStream(bb)
@@ -523,13 +527,14 @@ Public Class Form160
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
 
 
             Dim stream As MemoryStream = New MemoryStream()
             ' Saving with RawFormat keeps the image's original encoding when it is copied into
             ' hamzaphp.
             PictureBox1.Image.Save(stream, PictureBox1.Image.RawFormat)
-            Dim image_byte() As Byte = stream.GetBuffer()
+            Dim image_byte() As Byte = stream.ToArray()
             stream.Close()
             Dim oSqlConnection As SqlClient.SqlConnection = New SqlClient.SqlConnection(CSUD)
             Dim oSqlCommand As SqlClient.SqlCommand = New SqlClient.SqlCommand()
@@ -539,8 +544,11 @@ Public Class Form160
             oSqlCommand = New Data.SqlClient.SqlCommand(strSQL, oSqlConnection)
             oSqlCommand.Parameters.Add(oPara)
             oSqlConnection.Open()
-            oSqlCommand.ExecuteNonQuery()
-            oSqlConnection.Close()
+            Try
+                oSqlCommand.ExecuteNonQuery()
+            Finally
+                oSqlConnection.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1062")
