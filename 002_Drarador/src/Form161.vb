@@ -267,9 +267,9 @@ Public Class Form161
         Try
             lap_datagridveiw1()
             Call delet_caltevik_n("caltevik", "hamza40", tarkhname)
-            ' Only enddate is read again from the picker. strtdate keeps the value from the last
-            ' request and is Nothing if no report was requested.
-            enddate = Format(DateTimePicker2.Value, "yyyy/MM/dd")
+            ' enddate is read from the picker only when no report was requested. strtdate keeps the
+            ' value from the last request and is Nothing if no report was requested.
+            If enddate Is Nothing Then enddate = Format(DateTimePicker2.Value, "yyyy/MM/dd")
             Dim bas629 As String
             ' The text in bas629 is set only when bas63 is empty or zero; otherwise it is blank.
             If bas63 = "" Then
@@ -327,6 +327,7 @@ Public Class Form161
             data_adapter4.Fill(data_set4)
             kk4 = data_set4.Tables(0).Rows.Count - 1
             Dim Bildbien_b() As Byte
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             If kk4 = 0 Then
                 Bildbien_b = (CType(data_set4.Tables(0).Rows(kk4).Item("photo"), Byte()))
                 Dim Strom As New System.IO.MemoryStream(Bildbien_b)
@@ -334,10 +335,11 @@ Public Class Form161
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
             Dim ms As New System.IO.MemoryStream
             ' Saving with RawFormat keeps the source image's format in the stored bytes.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim arrImage() As Byte = ms.GetBuffer()
+            Dim arrImage() As Byte = ms.ToArray()
             ms.Close()
             Dim sqlconnection1 As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
@@ -345,8 +347,11 @@ Public Class Form161
             Dim cmdinsert As New SqlCommand(strSQLinsert, sqlconnection1)
             cmdinsert.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = arrImage
             sqlconnection1.Open()
-            cmdinsert.ExecuteNonQuery()
-            sqlconnection1.Close()
+            Try
+                cmdinsert.ExecuteNonQuery()
+            Finally
+                sqlconnection1.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - R1062")
         End Try
