@@ -432,6 +432,12 @@ Public Class Form163
                         b = "0000" & nn
                     ElseIf new_number <= 99999 Then
                         b = "000" & nn
+                    ElseIf new_number <= 999999 Then
+                        b = "00" & nn
+                    ElseIf new_number <= 9999999 Then
+                        b = "0" & nn
+                    Else
+                        b = nn
                     End If
 
                     ' Every renumbered line also has opp_aco set to mony.
