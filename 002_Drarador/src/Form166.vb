@@ -344,13 +344,15 @@ Public Class Form166
                 ms = New System.IO.MemoryStream(im)
                 PictureBox1.Image = System.Drawing.Image.FromStream(ms)
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
+                Dim oldImg As System.Drawing.Image = PictureBox1.Image
+                PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
             '------------------------------------------------------
             Dim stream As New MemoryStream
             ' Re-encodes in the image's own format, so the stored bytes keep the source file type.
             PictureBox1.Image.Save(stream, PictureBox1.Image.RawFormat)
-            Dim arrImage() As Byte = stream.GetBuffer
+            Dim arrImage() As Byte = stream.ToArray
             stream.Close()
             '-----------------------------------------
             ufff = New SqlClient.SqlConnection(CSUD)
@@ -363,8 +365,11 @@ Public Class Form166
             myCmdd.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = arrImage
             '--------------------------
             ufff.Open()
-            myCmdd.ExecuteNonQuery()
-            ufff.Close()
+            Try
+                myCmdd.ExecuteNonQuery()
+            Finally
+                ufff.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3339")
         End Try
