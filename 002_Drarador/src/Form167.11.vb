@@ -265,8 +265,8 @@ lap_datagridveiw1():    get_number("billt1")
 
         Next
         Dim mprsc As Decimal = TextBox17.Text.Trim * TextBox1.Text.Trim
-        Dim msdc As Decimal = Label2.Text * TextBox1.Text.Trim
-        Dim mtdc As Decimal = TextBox8.Text.Trim * TextBox1.Text.Trim
+        Dim msdc As Decimal = desc * TextBox1.Text.Trim
+        Dim mtdc As Decimal = tran * TextBox1.Text.Trim
 
 
         ' The counterpart account depends on KIND_R. i1 always takes TextBox2, even when it is
