@@ -172,14 +172,18 @@ Partial Public Class Form167
                         ' stream of Image.FromStream to stay open for as long as the image is
                         ' used.
                         Dim stream As New IO.MemoryStream(img)
+                        Dim oldImg As Image = PictureBox2.Image
                         PictureBox2.Image = Image.FromStream(stream)
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                     Else
                         Try
 
                             Dim xsearch As String = pp1 & "wph.jpg"
                             ' If the default picture cannot be loaded, the error is ignored and
                             ' the previous image stays on screen.
+                            Dim oldImg As Image = PictureBox2.Image
                             PictureBox2.Image = Image.FromFile(xsearch)
+                            If oldImg IsNot Nothing Then oldImg.Dispose()
                         Catch ex As Exception
 
                         End Try
@@ -217,7 +221,9 @@ Partial Public Class Form167
                 Try
 
                     Dim xsearch As String = pp1 & "wph.jpg"
+                    Dim oldImg As Image = PictureBox2.Image
                     PictureBox2.Image = Image.FromFile(xsearch)
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                 Catch ex As Exception
 
                 End Try
