@@ -150,12 +150,12 @@ Partial Public Class Form167
                     ComboBox2.Text = selp167
                     ComboBox13.Text = data_row2("sname1")
                 Else
-                    ' bas351 stays shown unless exactly one warehouse has the name selp167. In
-                    ' that case, both boxes take that row's names.
+                    ' bas351 stays shown unless exactly one warehouse has the name bas351 (selp167
+                    ' when bas351 is empty). In that case, both boxes take that row's names.
                     ComboBox2.Text = bas351
                     strSQL2 = "select * from stores1 where sname = @sname"
                     data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
-                    data_adapter2.SelectCommand.Parameters.AddWithValue("@sname", selp167)
+                    data_adapter2.SelectCommand.Parameters.AddWithValue("@sname", If(bas351 <> "", bas351, selp167))
                     data_set2 = New DataSet
                     data_adapter2.Fill(data_set2)
                     kk2 = data_set2.Tables(0).Rows.Count - 1
