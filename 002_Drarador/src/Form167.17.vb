@@ -61,7 +61,7 @@ Partial Public Class Form167
                     Pvat = Val(data_row12.Item("trem68")) 'D2
                 ElseIf datese_vat <= bas725 Then
                     Pvat = Val(data_row12.Item("trem69")) 'D3
-                ElseIf datese_vat >= bas728 Or datese_vat = bas728 Then
+                Else
                     Pvat = Val(data_row12.Item("trem70"))  'D4
                 End If
                 vat_k = Val(data_row12.Item("trem62"))
