@@ -275,8 +275,8 @@ Private Sub ToolStripMenuItem20_Click(ByVal sender As Object, ByVal e As EventAr
                 Exit Sub
             End If
 
-            ' delet_record89 reports its own errors and returns normally. The form reset and
-            ' success message below run even if a delete failed.
+            ' delet_record89 reports its own errors and then rethrows them. The form reset and
+            ' success message below run only when every delete succeeded.
             ToolStripLabel4.Visible = False
             ToolStripLabel5.Visible = True
 
@@ -331,6 +331,7 @@ Private Sub ToolStripMenuItem20_Click(ByVal sender As Object, ByVal e As EventAr
             cmd89.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4980")
+            Throw
         Finally
             ' Each call owns its connection and closes it here, whether or not the delete
             ' succeeded.
