@@ -376,6 +376,7 @@ Partial Public Class Form167
                 wd1 = ""
             End If
         Catch ex As Exception
+            wd1 = ""
         End Try
     End Sub
 
@@ -404,6 +405,7 @@ Partial Public Class Form167
                     wd2 = ""
                 End Try
             Else
+                mm = DataGridView1.CurrentRow.Index.ToString()
                 wd2 = ""
             End If
 
@@ -420,7 +422,9 @@ Partial Public Class Form167
                 ' The barcode shown follows the unit, so Column1 is replaced with the one for the
                 ' new unit.
                 wd3 = brcod(wd5TB, wd2)
-                DataGridView1.Rows(mm).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(mm).Cells("Column1").Value = wd3
+                End If
 
             End If
             infooo(mm)
