@@ -22,6 +22,7 @@ Partial Public Class Form167
             Else
                 SaveSetting("Drarador", "ranom", "flat55", 1)
                 serch1 = "1"
+                serch_name1 = "1"
             End If
             If serch_name1 = "1" Then
                 RadioButton9.Checked = True
