@@ -62,7 +62,7 @@ Partial Public Class Form167
                     ' kk11 = 2, three grid rows are added, and Label31 shows 3.
                     kk11 = data_set11.Tables(0).Rows.Count - 1
                     If kk11 >= 0 Then
-                        ' All rows are added at once and then written by position. Cells 1 to 19
+                        ' All rows are added at once and then written by position. Cells 1 to 20
                         ' must stay in this order in the designer, or values land in the wrong
                         ' columns. Cell 0 is not written here.
                         DataGridView2.Rows.Add(kk11 + 1)
@@ -109,7 +109,7 @@ Partial Public Class Form167
                                 .Rows(k211).Cells(17).Value = data_set11.Tables(0).Rows(k211).Item("pro6")
                                 .Rows(k211).Cells(18).Value = data_set11.Tables(0).Rows(k211).Item("trem35")
                                 .Rows(k211).Cells(19).Value = data_set11.Tables(0).Rows(k211).Item("trem36")
-                                .Rows(k211).Cells(19).Value = data_set11.Tables(0).Rows(k211).Item("trem37")
+                                .Rows(k211).Cells(20).Value = data_set11.Tables(0).Rows(k211).Item("trem37")
                             End With
                         Next
                         ' Reset runs only after the count is read and every row is copied into the
@@ -180,7 +180,7 @@ Partial Public Class Form167
                                 .Rows(k321).Cells(17).Value = data_set11.Tables(0).Rows(k321).Item("pro6")
                                 .Rows(k321).Cells(18).Value = data_set11.Tables(0).Rows(k321).Item("trem35")
                                 .Rows(k321).Cells(19).Value = data_set11.Tables(0).Rows(k321).Item("trem36")
-                                .Rows(k321).Cells(19).Value = data_set11.Tables(0).Rows(k321).Item("trem37")
+                                .Rows(k321).Cells(20).Value = data_set11.Tables(0).Rows(k321).Item("trem37")
                             End With
                         Next
                         data_set11.Reset()
@@ -226,7 +226,6 @@ Partial Public Class Form167
                             DataGridView2.Rows.Add(kk11 + 1)
                             For k42 As Integer = "0" To kk11
                                 data_row11 = data_set11.Tables(0).Rows(k42)
-                                DataGridView1.Rows.Add()
                                 jk = jk + 1
                                 ' Cells are addressed by column name here, so this branch does not
                                 ' depend on column order.
@@ -292,9 +291,6 @@ Partial Public Class Form167
                             Next
                         End If
                     Next
-                    If jk = -1 Then
-                        jk = 0
-                    End If
                     ' jk is the last row index written, so jk + 1 is the total across all entries.
                     Label31.Text = jk + 1
                 End If
