@@ -82,9 +82,9 @@ Partial Public Class Form167
                             DataGridView1.Rows(mow_data1_row).Cells("Column26").Value = Location_i(data_row11("mnumber"), ComboBox2.Text)
                             ' The item name goes into Column12 only when that cell is still empty.
                             If Custom10 = "الواحة" AndAlso DataGridView1.Rows(mow_data1_row).Cells("Column12").Value = "" Then DataGridView1.Rows(mow_data1_row).Cells("Column12").Value = data_row11("mname")
-                            ' Any quantity up to 1, including fractions such as 0.5, becomes "1"
-                            ' here. The later rows reset only values of 0 or below.
-                            If Val(DataGridView1.Rows(mow_data1_row).Cells("Column3").Value) <= 1 Then DataGridView1.Rows(mow_data1_row).Cells("Column3").Value = "1"
+                            ' Only zero or negative quantities become "1" here, as in the later
+                            ' rows.
+                            If Val(DataGridView1.Rows(mow_data1_row).Cells("Column3").Value) <= 0 Then DataGridView1.Rows(mow_data1_row).Cells("Column3").Value = "1"
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column22").Value) <= 0 Then DataGridView1.Rows(mow_data1_row).Cells("Column22").Value = "1"
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column23").Value) <= 0 Then DataGridView1.Rows(mow_data1_row).Cells("Column23").Value = "1"
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column57").Value) <= 0 Then DataGridView1.Rows(mow_data1_row).Cells("Column57").Value = "1"
@@ -165,7 +165,7 @@ Partial Public Class Form167
 
                             unit_2 = Val(data_row11("trem27"))
 
-                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                             DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                             DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
 
@@ -187,7 +187,6 @@ Partial Public Class Form167
                                 ' A zero price skips the division and stores "0".
                                 DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = "0"
                             End If
-                        End If
                         ' When bas28 is "0", the factor follows the unit in use: "1" for the first
                         ' unit, sub1 for the second, sub2 for the third. Otherwise trem27 is used.
                         If bas28 = "0" Then
@@ -203,6 +202,7 @@ Partial Public Class Form167
                             DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
                         End If
                         halh = "1"
+                        End If
                     Else
                         mow_data1_row = mow_data1_row + 1
                         Dim Combo15 As DataGridViewComboBoxCell = CType(DataGridView1.Rows(mow_data1_row).Cells("Column4"), DataGridViewComboBoxCell)
@@ -232,7 +232,7 @@ Partial Public Class Form167
                             DataGridView1.Rows(mow_data1_row).Cells("Column15").Value = data_row11("trem1")
 
                             If Custom10 = "الواحة" AndAlso DataGridView1.Rows(mow_data1_row).Cells("Column12").Value = "" Then DataGridView1.Rows(mow_data1_row).Cells("Column12").Value = data_row11("mname")
-                            ' Only zero or negative quantities are reset here, unlike the first
+                            ' Only zero or negative quantities are reset here, as in the first
                             ' ticked row.
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column3").Value) <= 0 Then DataGridView1.Rows(mow_data1_row).Cells("Column3").Value = "1"
                             If Val(DataGridView1.Rows(mow_data1_row).Cells("Column22").Value) <= 0 Then DataGridView1.Rows(mow_data1_row).Cells("Column22").Value = "1"
@@ -298,7 +298,7 @@ Partial Public Class Form167
 
                             unit_2 = Val(data_row11("trem27"))
 
-                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                             DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                             DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
                             DataGridView1.Rows(mow_data1_row).Cells("Column25").Value = data_row11("trem33")
@@ -326,11 +326,11 @@ Partial Public Class Form167
                             DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
 
                         End If
-' A blank item code also jumps here, and from either branch this label ends the loop, so
-' processing stops after the second ticked item or at the first blank code.
+' A blank item code also jumps here, and from either branch this label moves on to the
+' next lookup row, so every ticked item with a code is processed.
 ertt:
 
-                        Exit For
+                        Continue For
 
                     End If
                 End If
