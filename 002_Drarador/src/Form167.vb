@@ -827,7 +827,11 @@ Partial Public Class Form167
     ''' flags. It returns the previously active layout handle, or zero on failure. A caller that
     ''' wants to restore the old layout has to keep that return value.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Shared Function ActivateKeyboardLayout(ByVal HKL As Long, ByVal flags As Long) As Long
+        Return ActivateKeyboardLayoutNative(New IntPtr(HKL), CUInt(flags And &HFFFFFFFFL)).ToInt64()
+    End Function
+
+    Private Declare Auto Function ActivateKeyboardLayoutNative Lib "user32" Alias "ActivateKeyboardLayout" (ByVal HKL As IntPtr, ByVal flags As UInteger) As IntPtr
 
 
 End Class
