@@ -77,9 +77,9 @@ Public Class Form21
                     utxt = data_row17("taa02")
                 End If
             Next
-            ' Edit mode makes the next save update the row found by the text in utxt instead of
-            ' inserting a new one.
-            ne_n = "o"
+            ' Edit mode, set only when a row is picked, makes the next save update the row found by
+            ' the text in utxt instead of inserting a new one.
+            If ListView1.SelectedItems.Count > 0 Then ne_n = "o"
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A4086")
         End Try
