@@ -30,6 +30,28 @@ Public Class SweepStockReportsTests
                     End Sub)
     End Sub
 
+    ' Industry > factories definition (Form150): a factory picked in the list, then New, the pick undone and another
+    ' factory saved, adds that factory and leaves the picked one (undoing the pick put the screen back on editing it).
+    <Fact>
+    Public Sub AFactoryAddedAfterAPickWasUndoneLeavesThePickedOne()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim p = CType(Opened("Form150", Sub() ProgramFixture.ClickMenu(f, "ButtonItem109")), Form150)
+                        p.ToolStripButton1.PerformClick()
+                        p.TextBox1.Text = "S5 مصنع أول" : p.TextBox2.Text = "S5 First plant"
+                        p.ToolStripButton2.PerformClick()
+                        Dim picked = p.ListView1.Items.Cast(Of ListViewItem)().First(Function(x) x.SubItems(1).Text = "S5 مصنع أول")
+                        picked.Selected = True
+                        Application.DoEvents()
+                        p.ToolStripButton1.PerformClick()
+                        picked.Selected = False
+                        Application.DoEvents()
+                        p.TextBox1.Text = "S5 مصنع ثان" : p.TextBox2.Text = "S5 Second plant"
+                        p.ToolStripButton2.PerformClick()
+                        Assert.Equal(2, Rows("select * from drarador029 where taa01 like 'S5 %'").Count)
+                    End Sub)
+    End Sub
+
     ' Industry > operating orders table (Form141): a factory with no orders shows an empty table, with no message
     ' (A3189 'Count is less than or equal to 0' on opening and on each refresh).
     <Fact>
