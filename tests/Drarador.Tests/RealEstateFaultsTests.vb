@@ -94,6 +94,21 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A sale contract (Form149) with a term, edited and saved, keeps that term once (the edit added the terms again).
+    <Fact>
+    Public Sub AnEditedSaleContractKeepsItsTermOnce()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim s = CType(Opened("Form149", Sub() ProgramFixture.ClickMenu(f, "ButtonItem33")), Form149)
+                          s.ComboBox1.Text = "RfTerm Seller" : s.ComboBox2.Text = "RfTerm Buyer" : s.TextBox19.Text = "500000"
+                          s.DataGridView1.Rows.Add("1", "RfTerm paid in cash")
+                          s.ToolStripButton2.PerformClick()
+                          s.ToolStripButton9.PerformClick()
+                          s.ToolStripButton2.PerformClick()
+                          Assert.Single(Rows("select * from drarador012 where taa24 = 'RfTerm paid in cash'"))
+                      End Sub)
+    End Sub
+
     ' A lease of 12000 in one payment, begun today, shows 12000 due in the tenants' dues (Form161 left it out).
     <Fact>
     Public Sub ALeaseShowsInTheTenantsDues()
