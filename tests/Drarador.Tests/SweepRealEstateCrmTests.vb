@@ -43,6 +43,27 @@ Public Class SweepRealEstateCrmTests
                     End Sub)
     End Sub
 
+    ' The SMS screen (Form139, from the address book): a card is listed once after the load-all button is pressed twice
+    ' (the list was not cleared, so each customer was listed, and texted, twice).
+    <Fact>
+    Public Sub TheSmsListHoldsACardOnceAfterTwoLoads()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form138", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0204")), Form138)
+                        a.ToolStripButton4.PerformClick()
+                        a.TextBox7.Text = "SwSmsCard"
+                        Raise(a.TextBox7, "OnLeave", EventArgs.Empty)
+                        a.TextBox1.Text = "0509241359" : a.ComboBox1.Text = "SwSmsGroup"
+                        a.ToolStripButton3.PerformClick()
+                        Dim s = CType(Opened("Form139", Sub() a.ToolStripButton5.PerformClick()), Form139)
+                        s.RadioButton2.Checked = True
+                        Dim loadAll = CType(s.Controls.Find("Button1", True)(0), Button)
+                        loadAll.PerformClick()
+                        loadAll.PerformClick()
+                        Assert.Single(s.ListView1.Items.Cast(Of ListViewItem)().Where(Function(x) x.Text = "SwSmsCard"))
+                    End Sub)
+    End Sub
+
     ' A maintenance contract card (Form209) with one staff line is listed once by the text search of Form210.
     <Fact>
     Public Sub TheMaintenanceSearchListsAContractOnce()
