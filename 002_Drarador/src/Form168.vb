@@ -189,13 +189,6 @@ Partial Public Class Form168
         Try
             Dim url As String, urll As String
             Dim sms As String
-            Dim webControl1 As New WebBrowser
-            Dim webControl1l As New WebBrowser
-            Dim webControl2 As New WebBrowser
-            Dim webControl3 As New WebBrowser
-            Dim webControl4 As New WebBrowser
-            Dim webControl6 As New WebBrowser
-            Dim webControl5 As New WebBrowser
             Dim miniutes As String
             miniutes = Now.Minute
             ' Runs before Module1.Tdatet is read into ar, which is logged with every message.
@@ -213,6 +206,8 @@ Partial Public Class Form168
             url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
             ' Navigate returns without waiting for the gateway's reply, and no reply is read. The
             ' log rows below are written whatever the outcome of the send.
+            Dim webControl1 As New WebBrowser
+            dispose_when_done(webControl1)
             webControl1.Navigate(url)
             txt_sms_l1 = TextBox16.Text.Trim.Length
             ' Counts 70 characters per unit, rounded up, provided txt_sms_l1 keeps the fraction.
@@ -242,6 +237,8 @@ Partial Public Class Form168
             If bas736 = "1" Then
                 urll = bas244 & rbnumshow
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
+                Dim webControl1l As New WebBrowser
+                dispose_when_done(webControl1l)
                 webControl1l.Navigate(url)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -264,6 +261,8 @@ Partial Public Class Form168
             If bas737 = "1" Then
                 urll = bas734 & bas735
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
+                Dim webControl4 As New WebBrowser
+                dispose_when_done(webControl4)
                 webControl4.Navigate(url)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -295,6 +294,8 @@ Partial Public Class Form168
                 End If
                 sms = Conv_Uni_hex(TextBox16.Text.Trim)
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
+                Dim webControl2 As New WebBrowser
+                dispose_when_done(webControl2)
                 webControl2.Navigate(url)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -326,6 +327,8 @@ Partial Public Class Form168
                     End If
                     sms = Conv_Uni_hex(TextBox16.Text.Trim)
                     url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
+                    Dim webControl5 As New WebBrowser
+                    dispose_when_done(webControl5)
                     webControl5.Navigate(url)
                     txt_sms_l1 = TextBox16.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -351,4 +354,7 @@ Partial Public Class Form168
         End Try
     End Sub
 
+    Private Sub dispose_when_done(ByVal b As WebBrowser)
+        AddHandler b.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf b.Dispose))
+    End Sub
 End Class
