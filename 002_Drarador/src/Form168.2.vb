@@ -16,13 +16,6 @@ Partial Public Class Form168
     Sub smms2()
         Try
             Dim PWD1, mssg, hexMessage, l, telm, dnt As String
-            Dim ie As New WebBrowser
-            Dim ie2 As New WebBrowser
-            Dim ie3 As New WebBrowser
-            Dim ie4 As New WebBrowser
-            Dim ie5 As New WebBrowser
-            Dim ie6 As New WebBrowser
-            Dim ie7 As New WebBrowser
             Dim min As String = DateAndTime.Now.Minute
             Call For_time(Hour(Now), min)
             l = Tdatet
@@ -40,6 +33,8 @@ Partial Public Class Form168
             Dim UrlBase77 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
             ' WebBrowser.Navigate returns before the request completes, so the rows below are
             ' written whether or not the SMS was accepted.
+            Dim ie As New WebBrowser
+            dispose_when_done(ie)
             ie.Navigate(UrlBase77)
             txt_sms_l1 = TextBox16.Text.Trim.Length
             ' Parts are counted at 70 characters each: 140 characters give 2, and 141 give
@@ -85,6 +80,8 @@ Partial Public Class Form168
 
                 hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                 Dim UrlBase771 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
+                Dim ie2 As New WebBrowser
+                dispose_when_done(ie2)
                 ie2.Navigate(UrlBase771)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -119,6 +116,8 @@ Partial Public Class Form168
 
                     hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                     Dim UrlBase772 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
+                    Dim ie7 As New WebBrowser
+                    dispose_when_done(ie7)
                     ie7.Navigate(UrlBase772)
                     txt_sms_l1 = TextBox16.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -158,13 +157,6 @@ Partial Public Class Form168
 
         Try
             Dim PWD1, mssg, hexMessage, l, telm, dnt As String
-            Dim ie As New WebBrowser
-            Dim ie2 As New WebBrowser
-            Dim ie3 As New WebBrowser
-            Dim ie4 As New WebBrowser
-            Dim ie5 As New WebBrowser
-            Dim ie6 As New WebBrowser
-            Dim ie7 As New WebBrowser
             Dim min As String = DateAndTime.Now.Minute
             Call For_time(Hour(Now), min)
             l = Tdatet
@@ -177,6 +169,8 @@ Partial Public Class Form168
 
             hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
             Dim UrlBase77 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
+            Dim ie As New WebBrowser
+            dispose_when_done(ie)
             ie.Navigate(UrlBase77)
             txt_sms_l1 = TextBox16.Text.Trim.Length
             txt_sms_l1 = txt_sms_l1 / 70
@@ -210,6 +204,8 @@ Partial Public Class Form168
 
                 hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                 Dim UrlBase771 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
+                Dim ie2 As New WebBrowser
+                dispose_when_done(ie2)
                 ie2.Navigate(UrlBase771)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -240,6 +236,8 @@ Partial Public Class Form168
 
                     hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                     Dim UrlBase772 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
+                    Dim ie7 As New WebBrowser
+                    dispose_when_done(ie7)
                     ie7.Navigate(UrlBase772)
                     txt_sms_l1 = TextBox16.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
