@@ -662,13 +662,6 @@ Public Class Form211
             End If
             Dim strp4, strp5, str12 As String
 
-            Dim WebBrowser1 As New WebBrowser
-            Dim WebBrowser2 As New WebBrowser
-            Dim WebBrowser3 As New WebBrowser
-            Dim WebBrowser4 As New WebBrowser
-            Dim WebBrowser5 As New WebBrowser
-            Dim WebBrowser6 As New WebBrowser
-            Dim WebBrowser7 As New WebBrowser
 
             str12 = Now.Minute
             For_time(Now.Hour, str12)
@@ -687,6 +680,8 @@ Public Class Form211
             strp5 = "http://brazilboxtech.com/api/send.aspx?" _
                             & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                             & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
+            Dim WebBrowser1 As New WebBrowser
+            dispose_when_done(WebBrowser1)
             WebBrowser1.Navigate(strp5)
 
 
@@ -708,6 +703,8 @@ Public Class Form211
                 strp5 = "http://brazilboxtech.com/api/send.aspx?" _
                                   & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                                   & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
+                Dim WebBrowser2 As New WebBrowser
+                dispose_when_done(WebBrowser2)
                 WebBrowser2.Navigate(strp5)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -747,6 +744,8 @@ Public Class Form211
                 strp5 = "http://brazilboxtech.com/api/send.aspx?" _
                                 & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                                 & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
+                Dim WebBrowser3 As New WebBrowser
+                dispose_when_done(WebBrowser3)
                 WebBrowser3.Navigate(strp5)
 
 
@@ -771,6 +770,8 @@ Public Class Form211
                     strp5 = "http://brazilboxtech.com/api/send.aspx?" _
                                     & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                                     & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
+                    Dim WebBrowser7 As New WebBrowser
+                    dispose_when_done(WebBrowser7)
                     WebBrowser7.Navigate(strp5)
                     txt_sms_l1 = TextBox5.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -1574,5 +1575,8 @@ Public Class Form211
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4646")
         End Try
+    End Sub
+    Private Sub dispose_when_done(ByVal b As WebBrowser)
+        AddHandler b.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf b.Dispose))
     End Sub
 End Class
