@@ -12,13 +12,6 @@ Partial Public Class Form213
         Try
             ' Nothing is sent or logged unless bllance_sms is exactly the string "1".
             If bllance_sms = "1" Then
-                Dim WebBrowser1 As New WebBrowser
-                Dim WebBrowser2 As New WebBrowser
-                Dim WebBrowser5 As New WebBrowser
-                Dim WebBrowser9 As New WebBrowser
-                Dim WebBrowser12 As New WebBrowser
-                Dim WebBrowser11 As New WebBrowser
-                Dim WebBrowser3 As New WebBrowser
 
                 send_name = send_name
 
@@ -52,6 +45,8 @@ Partial Public Class Form213
 
                 ' Navigate only starts the request, and no response is read. A logged send means a
                 ' request was issued, not that it was delivered.
+                Dim WebBrowser1 As New WebBrowser
+                dispose_when_done(WebBrowser1)
                 WebBrowser1.Navigate(URL11)
                 txt_sms_l1 = (TextBox1.Text.Trim.Length)
                 ' Credits are counted in blocks of 70 characters of the trimmed text, including
@@ -73,6 +68,8 @@ Partial Public Class Form213
 
                     URL11 = "http://brazilboxtech.com/api/send.aspx?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&language=3&sender=" & send_name & "&mobile=" & fail_engneer_tel & "&message=" & tex9 & ""
 
+                    Dim WebBrowser2 As New WebBrowser
+                    dispose_when_done(WebBrowser2)
                     WebBrowser2.Navigate(URL11)
                     txt_sms_l1 = (TextBox1.Text.Trim.Length)
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -102,6 +99,8 @@ Partial Public Class Form213
                     tex9 = Conv_Uni_hex(TextBox1.Text.Trim)
                     URL11 = "http://brazilboxtech.com/api/send.aspx?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&language=3&sender=" & send_name & "&mobile=" & fail_engneer_tel & "&message=" & tex9 & ""
 
+                    Dim WebBrowser5 As New WebBrowser
+                    dispose_when_done(WebBrowser5)
                     WebBrowser5.Navigate(URL11)
                     txt_sms_l1 = (TextBox1.Text.Trim.Length)
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -120,6 +119,8 @@ Partial Public Class Form213
 
                         URL11 = "http://brazilboxtech.com/api/send.aspx?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&language=3&sender=" & send_name & "&mobile=" & fail_engneer_tel & "&message=" & tex9 & ""
 
+                        Dim WebBrowser3 As New WebBrowser
+                        dispose_when_done(WebBrowser3)
                         WebBrowser3.Navigate(URL11)
                         txt_sms_l1 = (TextBox1.Text.Trim.Length)
                         txt_sms_l1 = txt_sms_l1 / 70
@@ -535,4 +536,7 @@ Partial Public Class Form213
         End Try
     End Sub
 
+    Private Sub dispose_when_done(ByVal b As WebBrowser)
+        AddHandler b.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf b.Dispose))
+    End Sub
 End Class
