@@ -182,7 +182,7 @@ Partial Public Class Form1
             Dim mstream As New System.IO.MemoryStream()
             If PictureBox7.Image Is Nothing Then Exit Sub
             PictureBox7.Image.Save(mstream, System.Drawing.Imaging.ImageFormat.Png)
-            Dim arrImage() As Byte = mstream.GetBuffer()
+            Dim arrImage() As Byte = mstream.ToArray()
             cn = New SqlConnection(CSLSD)
             Dim cmd1 As New SqlCommand("INSERT INTO drarador_ph06 (photo,Path_txt,taa01,taa02,taa03,taa04,taa05,taa06 ) VALUES ( @Image,@Path_txt,@taa01,@taa02,@taa03,@taa04,@taa05,@taa06)", cn)
             ' Sized to the exact array length and sent as Image so the PNG bytes go in as binary.
