@@ -269,9 +269,7 @@ Partial Public Class Form103
                 Return
             End If
             PictureBox4.Image.Save(stream, System.Drawing.Imaging.ImageFormat.Jpeg)
-            ' GetBuffer returns the stream's whole internal buffer, which can be longer than the
-            ' image data that was written.
-            Dim pic As Byte() = stream.GetBuffer()
+            Dim pic As Byte() = stream.ToArray()
             stream.Close()
             Using thecon As New SqlConnection(CSUD)
             Dim thecmd As New SqlCommand
@@ -314,7 +312,7 @@ Partial Public Class Form103
                 PictureBox7.Image.Save(stream, System.Drawing.Imaging.ImageFormat.Png)
             End If
 
-            Dim pic As Byte() = stream.GetBuffer()
+            Dim pic As Byte() = stream.ToArray()
             conn = New SqlConnection(CSUD)
             Dim cmd As SqlCommand = New SqlCommand("INSERT INTO drarador_phqr (photo,taa01,taa02,taa03) VALUES ( @Image,@taa01,@taa02,@taa03)", conn)
             Dim IMG As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, pic.Length)
@@ -349,7 +347,7 @@ Partial Public Class Form103
                     Return
                 End If
                 PictureBox1.Image.Save(stream, System.Drawing.Imaging.ImageFormat.Jpeg)
-                Dim pic As Byte() = stream.GetBuffer()
+                Dim pic As Byte() = stream.ToArray()
                 stream.Close()
                 Dim thecon As New SqlConnection(CSUD)
                 Dim thecmd As New SqlCommand
@@ -371,7 +369,7 @@ Partial Public Class Form103
                     If (PictureBox3.Image IsNot Nothing) Then
                         PictureBox3.Image.Save(stream, System.Drawing.Imaging.ImageFormat.Jpeg)
                     End If
-                    Dim pic As Byte() = stream.GetBuffer()
+                    Dim pic As Byte() = stream.ToArray()
                     stream.Close()
                     Dim thecon As New SqlConnection(CSUD)
                     Dim thecmd As New SqlCommand
@@ -393,7 +391,7 @@ Partial Public Class Form103
                 If (PictureBox6.Image IsNot Nothing) Then
                     PictureBox6.Image.Save(stream, System.Drawing.Imaging.ImageFormat.Jpeg)
                 End If
-                Dim pic As Byte() = stream.GetBuffer()
+                Dim pic As Byte() = stream.ToArray()
                 stream.Close()
                 Dim thecon As New SqlConnection(CSUD)
                 Dim thecmd As New SqlCommand
