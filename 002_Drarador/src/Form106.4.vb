@@ -287,7 +287,7 @@ Partial Public Class Form106
             ' Re-encodes the displayed image in its own format, so the stored bytes come from
             ' whichever source was loaded above.
             Me.PictureBox1.Image.Save(MS1, Me.PictureBox1.Image.RawFormat)
-            Dim arrImage1() As Byte = MS1.GetBuffer
+            Dim arrImage1() As Byte = MS1.ToArray()
             MS1.Close()
             Dim con1 As New SqlConnection(CSUD)
             Dim cmd1 As New SqlCommand
