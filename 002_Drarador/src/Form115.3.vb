@@ -72,7 +72,7 @@ Partial Public Class Form115
                 Exit Sub
             End If
 
-            data = ims.GetBuffer
+            data = ims.ToArray()
             con = New SqlConnection(CSUD)
             ' The values land one column over from their names: column taa01 gets the padded
             ' number, taa02 the file name, taa03 TextBox7, taa04 the bill number, taa05 TextBox4
