@@ -221,8 +221,6 @@ Public Class Form127
                 End If
                 Call ToolStripButton1_Click(sender, e)
             ElseIf boi = "o" Then
-                ' bba is 0 when the number on screen did not match a stored voucher, and then
-                ' nothing is saved or texted.
                 If bba <= 0 Then
                 Else
                     updatee(bba)
@@ -695,7 +693,7 @@ Public Class Form127
             If old_logo IsNot Nothing Then old_logo.Dispose()
             Dim MS1 As New System.IO.MemoryStream()
             PictureBox1.Image.Save(MS1, PictureBox1.Image.RawFormat)
-            Dim PhotoByte1 As Byte() = MS1.GetBuffer()
+            Dim PhotoByte1 As Byte() = MS1.ToArray()
             MS1.Close()
             Dim conn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
