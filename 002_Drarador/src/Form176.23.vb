@@ -30,7 +30,7 @@ Partial Public Class Form176
             ' PictureBox1 displays, including the wph.jpg fallback.
             Dim Str As New System.IO.MemoryStream
             PictureBox1.Image.Save(Str, PictureBox1.Image.RawFormat)
-            Dim ByteImage() As Byte = Str.GetBuffer
+            Dim ByteImage() As Byte = Str.ToArray()
             Str.Close()
             Dim Sql As New SqlConnection(CSUD)
             Dim Cmd As New SqlCommand
