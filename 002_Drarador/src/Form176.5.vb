@@ -31,7 +31,7 @@ Partial Public Class Form176
                 PictureBox7.Image.Save(MS, System.Drawing.Imaging.ImageFormat.Png)
             End If
 
-            Dim arrImage() As Byte = MS.GetBuffer
+            Dim arrImage() As Byte = MS.ToArray()
             cn12100 = New SqlClient.SqlConnection(CSUD)
             Dim oCmd20 As SqlCommand = New SqlCommand("INSERT INTO drarador_phqr (photo,taa01,taa02,taa03) VALUES ( @Image,@taa01,@taa02,@taa03)", cn12100)
 
