@@ -343,7 +343,7 @@ Partial Public Class Form177
             Dim Str01 As New MemoryStream()
             ' RawFormat keeps the image in the format it was loaded in, rather than converting it.
             PictureBox1.Image.Save(Str01, PictureBox1.Image.RawFormat)
-            Dim Images As Byte() = Str01.GetBuffer
+            Dim Images As Byte() = Str01.ToArray()
 
             Str01.Close()
 
