@@ -934,7 +934,7 @@ chek21:
             ' The picture is saved again in its own format and stored as the only hamzaphp row.
             PictureBox1.Image.Save(mstream003, PictureBox1.Image.RawFormat)
 
-            Dim arrImage14() As Byte = mstream003.GetBuffer()
+            Dim arrImage14() As Byte = mstream003.ToArray()
 
             mstream003.Close()
 
