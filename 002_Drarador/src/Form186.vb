@@ -414,7 +414,7 @@ Public Class Form186
 
             ' Saving in RawFormat keeps the image's original encoding rather than converting it.
             PictureBox1.Image.Save(mstream, PictureBox1.Image.RawFormat)
-            arrImage = mstream.GetBuffer()
+            arrImage = mstream.ToArray()
 
             mstream.Close()
 
