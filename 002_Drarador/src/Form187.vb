@@ -164,7 +164,7 @@ Public Class Form187
             ' RawFormat keeps the format the image was loaded in, so the stored bytes match the
             ' source type.
             PictureBox1.Image.Save(picMemoryStream, PictureBox1.Image.RawFormat)
-            buffer = picMemoryStream.GetBuffer()
+            buffer = picMemoryStream.ToArray()
             picMemoryStream.Close()
 
             Dim sqlCN As New SqlConnection(CSUD)
