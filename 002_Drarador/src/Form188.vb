@@ -904,7 +904,7 @@ Public Class Form188
             ' Re-encodes the image in its own RawFormat before inserting it as the only hamzaphp
             ' row.
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
-            arrPicture = ms1.GetBuffer
+            arrPicture = ms1.ToArray()
             ms1.Close()
             oConn1 = New SqlConnection(CSUD)
             oCmd1 = New SqlCommand
