@@ -327,7 +327,7 @@ Partial Public Class Form189
             ' Saving with the image's own RawFormat keeps the stored bytes in the same encoding as
             ' the source.
             PictureBox1.Image.Save(stream, PictureBox1.Image.RawFormat)
-            Dim Bytes() As Byte = stream.GetBuffer()
+            Dim Bytes() As Byte = stream.ToArray()
             stream.Close()
             Dim conn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
