@@ -150,7 +150,7 @@ Partial Public Class Form19
             Dim pic As New MemoryStream
             ' Saving in RawFormat keeps the image's original encoding.
             PictureBox1.Image.Save(pic, PictureBox1.Image.RawFormat)
-            Dim PicByt As Byte() = pic.GetBuffer
+            Dim PicByt As Byte() = pic.ToArray()
             pic.Close()
             Dim cn As New SqlClient.SqlConnection(CSUD)
             Dim cmd As New SqlClient.SqlCommand
