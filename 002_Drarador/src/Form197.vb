@@ -1085,7 +1085,7 @@ Public Class Form197
             End If
             Dim ms1 As New MemoryStream
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
-            Dim data As [Byte]() = ms1.GetBuffer()
+            Dim data As [Byte]() = ms1.ToArray()
             ms1.Close()
             Dim conn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
