@@ -75,7 +75,7 @@ Partial Public Class Form20
             Dim stream As New System.IO.MemoryStream
             PictureBox1.Image.Save(stream, PictureBox1.Image.RawFormat)
             Dim mybytearray() As Byte
-            mybytearray = stream.GetBuffer
+            mybytearray = stream.ToArray()
             stream.Close()
             Dim TSQLConnectString As New SqlClient.SqlConnection(CSUD)
             Dim CMD As New SqlClient.SqlCommand
