@@ -649,7 +649,7 @@ hh:
             Dim mstream2 As New System.IO.MemoryStream()
             ' Re-encodes in the image's own format before storing the bytes.
             PictureBox1.Image.Save(mstream2, PictureBox1.Image.RawFormat)
-            data = mstream2.GetBuffer()
+            data = mstream2.ToArray()
             mstream2.Close()
             Dim connection As New SqlConnection(CSUD)
             Dim command As New SqlCommand
