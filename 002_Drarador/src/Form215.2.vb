@@ -231,7 +231,7 @@ Partial Public Class Form215
             ' If PictureBox1 has no image here, Save throws and the Catch below shows the message.
             PictureBox1.Image.Save(ImageStream, PictureBox1.Image.RawFormat)
             Dim Arr() As Byte
-            Arr = ImageStream.GetBuffer
+            Arr = ImageStream.ToArray()
             ImageStream.Close()
             Dim Connection As New SqlConnection(CSUD)
             Dim Command As New SqlCommand
