@@ -368,7 +368,7 @@ Partial Public Class Form217
             Dim MS1 As New System.IO.MemoryStream
             ' The image is saved in its own RawFormat, so a stored JPEG stays JPEG.
             PictureBox1.Image.Save(MS1, PictureBox1.Image.RawFormat)
-            Dim arrImage() As Byte = MS1.GetBuffer()
+            Dim arrImage() As Byte = MS1.ToArray()
             MS1.Close()
             Dim con As New SqlConnection(CSUD)
             Dim str As String
