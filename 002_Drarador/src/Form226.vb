@@ -371,7 +371,7 @@ Public Class Form226
             ' Both image sources pass through PictureBox1, so each is written back in its own
             ' format.
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
-            Dim byteImage3 As Byte() = ms1.GetBuffer()
+            Dim byteImage3 As Byte() = ms1.ToArray()
             ms1.Close()
             Dim oConn3 As New SqlClient.SqlConnection(CSUD)
             Dim oCmd3 As New SqlClient.SqlCommand
