@@ -184,7 +184,7 @@ Partial Public Class Form227
             Dim ms As New System.IO.MemoryStream()
             ' RawFormat keeps the encoding the image was loaded in rather than converting it.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim ray As Byte() = ms.GetBuffer()
+            Dim ray As Byte() = ms.ToArray()
             ms.Close()
             Dim sqlCONN As New SqlConnection(CSUD)
             Dim intResult As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
