@@ -234,7 +234,7 @@ Partial Public Class Form233
             ' each call without an error inserts one hamzaphp row.
             Dim ms As New System.IO.MemoryStream()
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim arrImage() As Byte = ms.GetBuffer
+            Dim arrImage() As Byte = ms.ToArray()
             ms.Close()
             Dim conn As New SqlConnection(CSUD)
             Dim sq As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
