@@ -412,7 +412,7 @@ Partial Public Class Form241
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
 
 
-            Dim barrImg As Byte() = ms.GetBuffer()
+            Dim barrImg As Byte() = ms.ToArray()
 
             ms.Close()
             Dim myConnz As New SqlClient.SqlConnection(CSUD)
