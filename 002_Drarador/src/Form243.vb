@@ -578,7 +578,7 @@ Public Class Form243
             Dim Ms As New MemoryStream
             ' RawFormat keeps the image in its own format instead of converting it.
             PictureBox1.Image.Save(Ms, PictureBox1.Image.RawFormat)
-            Dim Imge1() As Byte = Ms.GetBuffer
+            Dim Imge1() As Byte = Ms.ToArray()
             Ms.Close()
             Dim Conn As New SqlConnection(CSUD)
             Dim Cmd As New SqlCommand
