@@ -154,7 +154,7 @@ Public Class Form245
                 ' Saved as PNG, whatever format the file on disk was.
                 PictureBox1.Image.Save(strms, Imaging.ImageFormat.Png)
             End If
-            Dim img_data As Byte() = strms.GetBuffer()
+            Dim img_data As Byte() = strms.ToArray()
             conSQL = New SqlConnection(CSUD)
             Dim Sqlstr As String = "INSERT INTO drarador_ph02" & " (photo,Path_txt,taa01,taa02,taa03,taa04,taa05,taa06 )" & " VALUES ( @Image,@Path_txt,@taa01,@taa02,@taa03,@taa04,@taa05,@taa06)"
             Dim oCmd As New SqlCommand(Sqlstr, conSQL)
