@@ -255,7 +255,7 @@ Partial Public Class Form251
             If PictureBox4.Image Is Nothing Then Exit Sub
             PictureBox4.Image.Save(stream1, Imaging.ImageFormat.Jpeg)
             Dim byData() As Byte
-            byData = stream1.GetBuffer
+            byData = stream1.ToArray()
             stream1.Close()
             '===========================
             Dim cnn As New SqlConnection(CSUD)
@@ -301,7 +301,7 @@ Partial Public Class Form251
                 PictureBox7.Image.Save(stream, Imaging.ImageFormat.Png)
             End If
 
-            Dim bImage() As Byte = stream.GetBuffer
+            Dim bImage() As Byte = stream.ToArray()
             cn = New SqlConnection(CSUD)
             Dim cm As SqlCommand = New SqlCommand("INSERT INTO drarador_phqr (photo,taa01,taa02,taa03) VALUES ( @Image,@taa01,@taa02,@taa03)", cn)
             Dim Pram As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, bImage.Length)
@@ -338,7 +338,7 @@ Partial Public Class Form251
                 If PictureBox1.Image Is Nothing Then Exit Sub
                 PictureBox1.Image.Save(stream1, Imaging.ImageFormat.Jpeg)
                 Dim byData() As Byte
-                byData = stream1.GetBuffer
+                byData = stream1.ToArray()
                 stream1.Close()
                 '===========================
                 Dim cnn As New SqlConnection(CSUD)
@@ -372,7 +372,7 @@ Partial Public Class Form251
                         PictureBox3.Image.Save(stream1, Imaging.ImageFormat.Jpeg)
                     End If
                     Dim byData() As Byte
-                    byData = stream1.GetBuffer
+                    byData = stream1.ToArray()
                     stream1.Close()
                     '===========================
                     Dim cnn As New SqlConnection(CSUD)
@@ -406,7 +406,7 @@ Partial Public Class Form251
                     PictureBox6.Image.Save(stream1, Imaging.ImageFormat.Jpeg)
                 End If
                 Dim byData() As Byte
-                byData = stream1.GetBuffer
+                byData = stream1.ToArray()
                 stream1.Close()
                 '===========================
                 Dim cnn As New SqlConnection(CSUD)
