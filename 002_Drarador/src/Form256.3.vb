@@ -307,7 +307,7 @@ Partial Public Class Form256
             Dim ms1 As New MemoryStream
             ' The image is re-encoded in its own format before it is stored.
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
-            Dim img1() As Byte = ms1.GetBuffer
+            Dim img1() As Byte = ms1.ToArray()
             ms1.Close()
             Dim con1 As New SqlConnection(CSUD)
             Dim cmd1 As SqlCommand
