@@ -40,7 +40,7 @@ Partial Public Class Form3
             ' Saving in RawFormat keeps the encoding the picture was read in, so a JPEG is stored
             ' as a JPEG.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim img As Byte() = ms.GetBuffer()
+            Dim img As Byte() = ms.ToArray()
             ms.Close()
             Dim cn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
