@@ -255,7 +255,7 @@ Partial Public Class Form35
             ' Saving in RawFormat keeps the image's own encoding, whether it came from the
             ' database or the file.
             PictureBox1.Image.Save(stream, PictureBox1.Image.RawFormat)
-            Dim picture As Byte() = stream.GetBuffer()
+            Dim picture As Byte() = stream.ToArray()
             stream.Close()
             Dim dbConnection As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand()
