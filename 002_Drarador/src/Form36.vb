@@ -197,9 +197,7 @@ Public Class Form36
             Dim str As New IO.MemoryStream()
             ' RawFormat keeps the image's original encoding.
             PictureBox1.Image.Save(str, PictureBox1.Image.RawFormat)
-            ' GetBuffer returns the stream's whole internal array, which can be longer than the
-            ' bytes written.
-            Dim img1 As Byte() = str.GetBuffer()
+            Dim img1 As Byte() = str.ToArray()
             str.Close()
             Dim cn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
