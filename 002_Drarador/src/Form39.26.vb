@@ -43,7 +43,7 @@ Partial Public Class Form39
             ' The shown image is re-encoded in its own RawFormat before it is stored in hamzaphp.
             Dim ms5 As MemoryStream = New MemoryStream()
             Me.PictureBox1.Image.Save(ms5, Me.PictureBox1.Image.RawFormat)
-            Dim im() As Byte = ms5.GetBuffer
+            Dim im() As Byte = ms5.ToArray()
             ms5.Close()
             Dim con As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
