@@ -190,7 +190,7 @@ Partial Public Class Form4
             ' The image is saved back in its own RawFormat, so a stored JPEG stays JPEG.
             Me.PictureBox1.Image.Save(ms1, Me.PictureBox1.Image.RawFormat)
 
-            Dim Pic() As Byte = ms1.GetBuffer()
+            Dim Pic() As Byte = ms1.ToArray()
             ms1.Close()
 
             Dim connection As SqlConnection = New SqlConnection(CSUD)
