@@ -483,7 +483,7 @@ Partial Public Class Form43
             ' The image is saved again in its own RawFormat, so the bytes written keep the source
             ' image's format.
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
-            Dim arrImage1() As Byte = ms1.GetBuffer()
+            Dim arrImage1() As Byte = ms1.ToArray()
             ms1.Close()
 
 
