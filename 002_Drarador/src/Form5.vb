@@ -887,9 +887,7 @@ Public Class Form5
 
             Dim MS As New MemoryStream()
             PictureBox8.Image.Save(MS, PictureBox8.Image.RawFormat)
-            ' GetBuffer returns the stream's whole internal buffer, which can be longer than the
-            ' bytes written. The stored blob may therefore end with extra zero bytes.
-            Dim B() As Byte = MS.GetBuffer
+            Dim B() As Byte = MS.ToArray()
             MS.Close()
             Dim cnn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand()
