@@ -314,7 +314,7 @@ Partial Public Class Form66
             Dim ms As New MemoryStream
             ' Saving with RawFormat keeps the image in the format it was loaded in.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim data() As Byte = ms.GetBuffer
+            Dim data() As Byte = ms.ToArray()
             ms.Close()
             Dim con As New SqlConnection(CSUD)
             Dim cmd2 As New SqlCommand
