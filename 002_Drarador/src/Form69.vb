@@ -544,10 +544,7 @@ Public Class Form69
                         Dim conn As SqlConnection = Nothing
                         Dim oStream As New MemoryStream
                         PictureBox2.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
-                        ' GetBuffer returns the whole internal buffer of the MemoryStream. The
-                        ' stored bytes can therefore run past the end of the PNG data, and
-                        ' content.Length is the buffer's length.
-                        Dim content As Byte() = oStream.GetBuffer()
+                        Dim content As Byte() = oStream.ToArray()
                         conn = New SqlConnection(CSUD)
                         Dim cmd As SqlCommand = New SqlCommand("UPDATE hamzaph SET photo = @Image WHERE txt = '" & Replace(t2, "'", "''") & "'", conn)
                         Dim param As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, content.Length)
@@ -568,7 +565,7 @@ Public Class Form69
 
                         End If
 
-                        Dim content As Byte() = oStream.GetBuffer()
+                        Dim content As Byte() = oStream.ToArray()
                         conn = New SqlConnection(CSUD)
                         Dim cmd As SqlCommand = New SqlCommand("INSERT INTO hamzaph (photo,txt) VALUES ( @Image,'" & Replace(t2, "'", "''") & "')", conn)
                         Dim param As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, content.Length)
@@ -602,7 +599,7 @@ Public Class Form69
                                 PictureBox1.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
                             End If
 
-                            Dim content As Byte() = oStream.GetBuffer()
+                            Dim content As Byte() = oStream.ToArray()
                             conn = New SqlConnection(CSUD)
                             Dim cmd As SqlCommand = New SqlCommand("UPDATE hamzaph SET photo = @Image WHERE txt = '" & Replace(t2, "'", "''") & "'", conn)
                             Dim param As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, content.Length)
@@ -630,7 +627,7 @@ Public Class Form69
                                 PictureBox1.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
                             End If
 
-                            Dim content As Byte() = oStream.GetBuffer()
+                            Dim content As Byte() = oStream.ToArray()
                             conn = New SqlConnection(CSUD)
                             Dim cmd As SqlCommand = New SqlCommand("INSERT INTO hamzaph (photo,txt ) VALUES ( @Image,'" & Replace(t2, "'", "''") & "')", conn)
                             Dim param As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, content.Length)
@@ -665,7 +662,7 @@ Public Class Form69
                             PictureBox3.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
                         End If
 
-                        Dim content As Byte() = oStream.GetBuffer()
+                        Dim content As Byte() = oStream.ToArray()
                         conn = New SqlConnection(CSUD)
                         Dim cmd As SqlCommand = New SqlCommand("UPDATE hamzaph1 SET photo = @Image WHERE txt = '" & Replace(t2, "'", "''") & "'", conn)
                         Dim param As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, content.Length)
@@ -688,7 +685,7 @@ Public Class Form69
                             PictureBox3.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
                         End If
 
-                        Dim content As Byte() = oStream.GetBuffer()
+                        Dim content As Byte() = oStream.ToArray()
                         conn = New SqlConnection(CSUD)
                         Dim cmd As SqlCommand = New SqlCommand("INSERT INTO hamzaph1 (photo,txt ) VALUES ( @Image,'" & Replace(t2, "'", "''") & "')", conn)
                         Dim param As SqlParameter = New SqlParameter("@Image", SqlDbType.Image, content.Length)
