@@ -68,7 +68,7 @@ Partial Public Class Form74
             ' loaded image, whether it came from the database or from wph.jpg.
             Dim tstr As New IO.MemoryStream
             PictureBox1.Image.Save(tstr, PictureBox1.Image.RawFormat)
-            Dim tbyte() As Byte = tstr.GetBuffer
+            Dim tbyte() As Byte = tstr.ToArray()
             tstr.Close()
 
             Dim tcon As New SqlConnection(CSUD)
