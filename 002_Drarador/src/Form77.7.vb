@@ -42,7 +42,7 @@ Partial Public Class Form77
             'Bitmap to Byte...
             If PictureBox1.Image Is Nothing Then Exit Sub
             PictureBox1.Image.Save(ms3, PictureBox1.Image.RawFormat)
-            arrImage = ms3.GetBuffer
+            arrImage = ms3.ToArray()
             ms3.Close()
 
             connection = New SqlConnection(CSUD)
