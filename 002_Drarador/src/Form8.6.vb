@@ -64,7 +64,7 @@ Partial Public Class Form8
             ' The image is saved in its own RawFormat, so the stored bytes keep the encoding it
             ' was loaded with, whether from the database or the file.
             PictureBox1.Image.Save(str, PictureBox1.Image.RawFormat)
-            ss = str.GetBuffer()
+            ss = str.ToArray()
             str.Close()
 
 
