@@ -127,7 +127,7 @@ Partial Public Class Form80
             Dim ms As New System.IO.MemoryStream()
             ' The image is re-encoded in its own format before it is stored.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim imagedata As Byte() = ms.GetBuffer
+            Dim imagedata As Byte() = ms.ToArray()
             ms.Close()
             Dim Adccnn As New SqlConnection(CSUD)
             Dim myCommand As New SqlCommand
