@@ -521,7 +521,7 @@ Public Class Form93
             ' RawFormat keeps the encoding the image was loaded with, whether from the table or
             ' from the file.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
-            Dim picture As Byte() = ms.GetBuffer()
+            Dim picture As Byte() = ms.ToArray()
             ms.Close()
             Dim oCSUD = New SqlConnection(CSUD)
             Dim oCmd1 As New SqlCommand
