@@ -1116,7 +1116,7 @@ e:
             ' The image is re-encoded in its own format and stored as the single row of hamzaphp,
             ' which delet_hamzaphp has just emptied.
             PictureBox1.Image.Save(mstream1, PictureBox1.Image.RawFormat)
-            Dim arrImage1() As Byte = mstream1.GetBuffer()
+            Dim arrImage1() As Byte = mstream1.ToArray()
             mstream1.Close()
             Dim cn1 As New SqlConnection(CSUD)
             Dim cmd1 As New SqlCommand
