@@ -239,7 +239,7 @@ Partial Public Class form253
             Dim ms As New MemoryStream()
             If PictureBox4.Image Is Nothing Then Exit Sub
             PictureBox4.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-            Dim data() As Byte = ms.GetBuffer
+            Dim data() As Byte = ms.ToArray()
             ms.Close()
             Dim CN1 As New SqlConnection(CSUD)
             Dim CMD As New SqlCommand
@@ -277,7 +277,7 @@ Partial Public Class form253
                 If PictureBox7.Image Is Nothing Then Exit Sub
                 PictureBox7.Image.Save(ms, ImageFormat.Png)
             End If
-            imgdata = ms.GetBuffer
+            imgdata = ms.ToArray()
 
             conn = New SqlConnection(CSUD)
             cmd = New SqlCommand("INSERT INTO drarador_phqr (photo,taa01,taa02,taa03) VALUES ( @Image,@taa01,@taa02,@taa03)", conn)
@@ -307,7 +307,7 @@ Partial Public Class form253
                 ' and the hamzaphp1 step is skipped too.
                 If PictureBox1.Image Is Nothing Then Exit Sub
                 PictureBox1.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                Dim data() As Byte = ms.GetBuffer
+                Dim data() As Byte = ms.ToArray()
                 ms.Close()
                 Dim CN1 As New SqlConnection(CSUD)
                 Dim CMD As New SqlCommand
@@ -332,7 +332,7 @@ Partial Public Class form253
                     If PictureBox3.Image IsNot Nothing Then
                         PictureBox3.Image.Save(ms1, System.Drawing.Imaging.ImageFormat.Jpeg)
                     End If
-                    Dim data1() As Byte = ms1.GetBuffer
+                    Dim data1() As Byte = ms1.ToArray()
                     ms1.Close()
                     Dim CN11 As New SqlConnection(CSUD)
                     Dim CMD1 As New SqlCommand
@@ -356,7 +356,7 @@ Partial Public Class form253
                 If PictureBox6.Image IsNot Nothing Then
                     PictureBox6.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                 End If
-                Dim data() As Byte = ms.GetBuffer
+                Dim data() As Byte = ms.ToArray()
                 ms.Close()
                 Dim CN1 As New SqlConnection(CSUD)
                 Dim cmd As New SqlCommand
