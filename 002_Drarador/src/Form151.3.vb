@@ -17,8 +17,8 @@ Partial Public Class Form151
     ''' </summary>
     Public Sub smms()
 
-        ' Any exception ends the method silently. Messages already sent and rows already written
-        ' stay, and the remaining recipients are skipped.
+        ' Any exception ends the method and shows its message. Messages already sent and rows
+        ' already written stay, and the remaining recipients are skipped.
         Try
             Dim m1, smsurl, u8, m2 As String
             ' Each recipient gets its own WebBrowser, so a later Navigate does not replace a
@@ -175,12 +175,11 @@ Partial Public Class Form151
                 '------------------------------رقم الهاتف
                 If Label29.Text = "السعودية" Then
                     ' Val drops the leading zero before the country code is added. For example,
-                    ' 0501234567 becomes 966501234567. The Syrian branch keeps the typed text as
-                    ' it is.
+                    ' 0501234567 becomes 966501234567. The Syrian branch drops it the same way.
                     m1 = "966" & Val(TextBox7.Text.Trim)
                 Else
                     If Label29.Text = "سوريا" Then
-                        m1 = "963" + TextBox7.Text.Trim
+                        m1 = "963" & Val(TextBox7.Text.Trim)
                     End If
                 End If
 
@@ -268,7 +267,7 @@ Partial Public Class Form151
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "تنبيه")
         End Try
 
     End Sub
