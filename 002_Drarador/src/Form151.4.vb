@@ -42,6 +42,7 @@ Partial Public Class Form151
             ' The staff message is encoded once, and the same encoded text is reused for every
             ' staff copy below.
             ch = Conv_Uni_hex(TextBox5.Text.Trim)
+            Release_when_done(ServicesViewer)
             ServicesViewer.Navigate("https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name2 + "&mobile=" + num1 + "&message=" + ch + "")
             txt_sms_l1 = TextBox5.Text.Trim.Length
             ' Segments are counted at 70 characters each and rounded up, so 70 characters bill as
@@ -72,6 +73,7 @@ Partial Public Class Form151
             ' and rbnumshow.
             If bas736 = "1" Then
                 num1 = bas244 + rbnumshow
+                Release_when_done(ServicesViewer1)
                 ServicesViewer1.Navigate("https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name2 + "&mobile=" + num1 + "&message=" + ch + "")
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -93,6 +95,7 @@ Partial Public Class Form151
             ' When bas737 is "1", another copy goes to the number built from bas734 and bas735.
             If bas737 = "1" Then
                 num1 = bas734 + bas735
+                Release_when_done(ServicesViewer22)
                 ServicesViewer22.Navigate("https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name2 + "&mobile=" + num1 + "&message=" + ch + "")
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -137,6 +140,7 @@ Partial Public Class Form151
                 ' The customer text differs from the staff text, so it is encoded again before
                 ' sending.
                 ch = Conv_Uni_hex(TextBox5.Text.Trim)
+                Release_when_done(ServicesViewer2)
                 ServicesViewer2.Navigate("https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name2 + "&mobile=" + num1 + "&message=" + ch + "")
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -168,6 +172,7 @@ Partial Public Class Form151
 
 
                     ch = Conv_Uni_hex(TextBox5.Text.Trim)
+                    Release_when_done(ServicesViewer3)
                     ServicesViewer3.Navigate("https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" + send_name2 + "&mobile=" + num1 + "&message=" + ch + "")
                     txt_sms_l1 = TextBox5.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
