@@ -298,7 +298,7 @@ Partial Public Class Form152
                     End If
                 End If
                 Sppr(z, kk1)
-                ProgressBar1.Value = 80 + (ppr * 20) / 100
+                ProgressBar1.Value = 80 + (ppr * 10) / 100
                 Application.DoEvents()
             Next
             ExpandablePanel5.TitleText = "برمجة " & (K2 + 1).ToString
