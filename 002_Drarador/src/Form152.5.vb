@@ -452,7 +452,7 @@ aab:
                 End If
 aad:
                 Sppr(i, kk1)
-                ProgressBar1.Value = 80 + ppr * 20 / 100
+                ProgressBar1.Value = 80 + ppr * 10 / 100
                 Application.DoEvents()
             Next
 
@@ -528,8 +528,7 @@ aad:
 
                 End If
                 Sppr(i, kk1)
-                ' This band starts at 90 and covers 10 points, overlapping the end of the previous
-                ' band.
+                ' This band starts at 90 and covers the last 10 points.
                 ProgressBar1.Value = 90 + ppr * 10 / 100
                 Application.DoEvents()
             Next
