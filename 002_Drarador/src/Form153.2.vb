@@ -20,8 +20,8 @@ Partial Public Class Form153
 
             Call lap_datagridveiw2()
 
-            ' cr11 is used as the last row index to scan.
-            For i As Integer = 0 To cr11
+            ' cr12, set by lap_datagridveiw2, is the last row index to scan.
+            For i As Integer = 0 To cr12
                 DataGridView2.Rows(i).Selected = False
                 ' Rows up to and including the previous hit (mtgg) are skipped so that the same
                 ' row is not found again.
@@ -51,12 +51,12 @@ Partial Public Class Form153
 
                     ElseIf RadioButton8.Checked = True Then
                     End If
-                    ' When the scan reaches the last row, mtgg goes back to -1 so the next click
-                    ' searches from the top again.
-                    If i = cr11 Then
-                        DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                        mtgg = -1
-                    End If
+                End If
+                ' When the scan reaches the last row, mtgg goes back to -1 so the next click
+                ' searches from the top again.
+                If i = cr12 Then
+                    DataGridView2.FirstDisplayedScrollingRowIndex = 0
+                    mtgg = -1
                 End If
             Next i
 
@@ -393,7 +393,7 @@ Partial Public Class Form153
                 Call jardd_1(data_row5("mcom"), data_row5("mnumber"), data_row5("mname"), mvar1)
                 Call Sppr(i, kk5)
                 ProgressBar1.Value = ppr
-                Label43.Text = "جرد مواد  " & (i + 1) & " / " & kk5
+                Label43.Text = "جرد مواد  " & (i + 1) & " / " & (kk5 + 1)
                 ' Lets the form repaint and update the progress bar during the long loop; clicks
                 ' are also processed meanwhile.
                 Application.DoEvents()
