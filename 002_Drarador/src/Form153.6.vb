@@ -162,6 +162,7 @@ Partial Public Class Form153
             Dim cr4 As Integer = data_set4.Tables(0).Rows.Count - 1
             ' The stored photo is used only when exactly one row matches. Otherwise the fallback
             ' wph.jpg is loaded from the pp1 folder.
+            Dim old_image4 As System.Drawing.Image = PictureBox1.Image
             If cr4 = 0 Then
 
                 mmm4 = data_set4.Tables(0).Rows(cr4).Item("photo")
@@ -176,12 +177,13 @@ Partial Public Class Form153
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph" & ".jpg")
 
             End If
+            If old_image4 IsNot Nothing Then old_image4.Dispose()
 
             Dim ms4 As New System.IO.MemoryStream()
             ' RawFormat re-encodes the image in the format it was loaded from, whether it came
             ' from the database or from the file.
             PictureBox1.Image.Save(ms4, PictureBox1.Image.RawFormat)
-            Dim data4 As Byte() = ms4.GetBuffer()
+            Dim data4 As Byte() = ms4.ToArray()
             ms4.Close()
 
             Dim cn4 As New SqlClient.SqlConnection(CSUD)
@@ -370,6 +372,7 @@ Partial Public Class Form153
             Dim dd1, dd2, dd3, dd4, dd5, dd6, dd7, dd8 As String
 
             Call lap_datagridveiw1()
+            If mtgg >= cr11 Then mtgg = -1
 
             For i5 = 0 To cr11 Step 1
 
