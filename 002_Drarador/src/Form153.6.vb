@@ -191,9 +191,12 @@ Partial Public Class Form153
             Dim cmd6 As New SqlClient.SqlCommand(query4, cn4)
 
             cmd6.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = data4
-            cn4.Open()
-            cmd6.ExecuteNonQuery()
-            cn4.Close()
+            Try
+                cn4.Open()
+                cmd6.ExecuteNonQuery()
+            Finally
+                cn4.Close()
+            End Try
 
 
         Catch ex As Exception
