@@ -521,6 +521,7 @@ Public Class Form156
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk4 As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim old_image As System.Drawing.Image = PictureBox1.Image
             If kk4 = 0 Then
                 Dim dataImage As Byte() = CType(data_set4.Tables(0).Rows(kk4)("photo"), Byte())
                 Dim mstream As New System.IO.MemoryStream(dataImage)
@@ -528,6 +529,7 @@ Public Class Form156
             Else
                 PictureBox1.Image = Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_image IsNot Nothing Then old_image.Dispose()
             Dim MemoryStr As New MemoryStream()
             ' The image is saved in its own raw format before being written to the database.
             PictureBox1.Image.Save(MemoryStr, PictureBox1.Image.RawFormat)
