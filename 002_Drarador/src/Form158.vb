@@ -348,12 +348,12 @@ Public Class Form158
             End If
 
 
-            ' boi "n" means a new voucher: it is inserted and the form is reset for the next one.
-            ' boi "o" means a loaded number. bba is 0 when that number was not found, and then
-            ' nothing is written and no message is shown.
+            ' boi "n" means a new voucher: it is inserted and, once stored, the form is reset for
+            ' the next one. boi "o" means a loaded voucher; a number that was not found leaves
+            ' boi "n".
             If boi = "n" Then
                 saave()
-                ToolStripButton1_Click(sender, e)
+                If saved_ok Then ToolStripButton1_Click(sender, e)
             ElseIf boi = "o" Then
                 If bba <= 0 Then
                     Exit Sub
@@ -365,6 +365,7 @@ Public Class Form158
         End Try
     End Sub
     Sub saave()
+        saved_ok = False
         Try
             ' The number is worked out again at save time from the highest saved type-"2" voucher.
             ' If another voucher was saved since the form was cleared, it can differ from the
@@ -462,6 +463,7 @@ Public Class Form158
             cmd1.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3017")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -474,9 +476,9 @@ Public Class Form158
             If t1 < 1 Then
                 Exit Sub
             End If
-            ' boi becomes "o" even when no row matches. bba is then 0, and a later save writes
-            ' nothing. This also happens on a new form when the proposed number is entered or the
-            ' number box loses focus, because that number has no row yet.
+            ' boi becomes "o" here and goes back to "n" when no row matches, so a later save
+            ' stores the form as a new voucher. This also happens on a new form when the proposed
+            ' number is entered or the number box loses focus, because that number has no row yet.
             boi = "o"
             strSQL3 = "select * from drarador022 where taa21 = '2' and taa01 = @taa01 "
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
@@ -529,6 +531,7 @@ Public Class Form158
                 ToolStripLabel4.Text = user_name
                 ToolStripLabel5.Visible = True
                 bba = 0
+                boi = "n"
 
                 ' data_row3 still holds the last voucher shown, so a missing number keeps that
                 ' voucher's date.
@@ -691,7 +694,7 @@ Public Class Form158
             Dim m As New System.IO.MemoryStream()
             ' Saving in the image's own RawFormat keeps the bytes in the format that was loaded.
             PictureBox1.Image.Save(m, PictureBox1.Image.RawFormat)
-            Dim imagem() As Byte = m.GetBuffer()
+            Dim imagem() As Byte = m.ToArray()
             m.Close()
             Dim conexion As New SqlConnection(CSUD)
             Dim oCmd2 As New SqlCommand
