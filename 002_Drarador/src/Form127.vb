@@ -212,14 +212,14 @@ Public Class Form127
                 chkk = 0
             End If
             saved_ok = False
-            ' A new voucher resets the form afterwards so the box shows the following number. An
-            ' edited one stays on screen.
+            ' A stored new voucher resets the form afterwards so the box shows the following
+            ' number. An edited one stays on screen.
             If boi = "n" Then
                 saave()
                 If bas562 = "1" AndAlso saved_ok Then
                     Call sms_send()
                 End If
-                Call ToolStripButton1_Click(sender, e)
+                If saved_ok Then Call ToolStripButton1_Click(sender, e)
             ElseIf boi = "o" Then
                 If bba <= 0 Then
                 Else
@@ -466,7 +466,7 @@ Public Class Form127
     End Sub
     ''' <summary>
     ''' Deletes rows where column t1 equals t2 and column t3 equals t4. The values are parameters;
-    ''' the table and column names are placed in the SQL text. Errors are shown, not rethrown.
+    ''' the table and column names are placed in the SQL text. Errors are shown and rethrown.
     ''' </summary>
     Public Sub delet_record4(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String)
         oCmd = New SqlCommand
@@ -481,14 +481,14 @@ Public Class Form127
             ocmd23.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3017")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     ''' <summary>
-    ''' Loads voucher t1 into the form; numbers below 1 are ignored. boi becomes "o" even when no
-    ''' row is found. bba is then 0, and Save does nothing until a stored voucher is loaded or New
-    ''' is pressed.
+    ''' Loads voucher t1 into the form; numbers below 1 are ignored. boi becomes "o", and goes back
+    ''' to "n" when no row is found, so Save stores the form as a new voucher.
     ''' </summary>
     Public Sub lode_b(ByVal t1 As Integer)
         Try
@@ -538,6 +538,7 @@ Public Class Form127
                 ' which one is missing.
                 ToolStripLabel5.Visible = True
                 bba = 0
+                boi = "n"
                 TextBox8.Text = ""
                 TextBox2.Text = ""
                 Label17.Text = ""
