@@ -55,6 +55,21 @@ Public Class RealEstateFaultsTests
         Assert.Single(Rows("select * from drarador022 where taa03 = 'RfReceiptKept'"))
     End Sub
 
+    ' A new property payment voucher (Form158) is stored when its number box was left before the save (leaving it
+    ' looked the proposed number up, found no voucher, and the save then wrote nothing).
+    <Fact>
+    Public Sub ANewPaymentVoucherIsSavedAfterItsNumberBoxWasLeft()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form158", Sub() ProgramFixture.ClickMenu(f, "ButtonItem47")), Form158)
+                        Dim box = v.ToolStripTextBox1.Control
+                        box.GetType().GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
+                        v.TextBox8.Text = "RfPayeeAfterLeave" : v.TextBox2.Text = "250"
+                        v.ToolStripButton2.PerformClick()
+                    End Sub)
+        Assert.Single(Rows("select * from drarador022 where taa03 = 'RfPayeeAfterLeave'"))
+    End Sub
+
     ' The lease screen's Last and the rent contract screen's First step over their own contracts only (Form5 read a
     ' rent contract's row: A2886; Form144 found nothing at a lease's number).
     <Fact>
