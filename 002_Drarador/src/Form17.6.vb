@@ -185,6 +185,7 @@ Partial Public Class Form17
                             alast_bakit1 = CDec(AsgCmd.ExecuteScalar)
                         Catch MyError As Exception
                             MsgBox(MyError.Message, MsgBoxStyle.Exclamation, "DorroRio - A4449")
+                            Continue For
                         Finally
                             AsgConnection.Close()
                         End Try
