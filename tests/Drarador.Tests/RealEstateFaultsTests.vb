@@ -55,6 +55,28 @@ Public Class RealEstateFaultsTests
         Assert.Single(Rows("select * from drarador022 where taa03 = 'RfReceiptKept'"))
     End Sub
 
+    ' Delete on a new, empty eviction card (Form154) deletes nothing (it deleted the card shown before New).
+    <Fact>
+    Public Sub DeleteAfterNewLeavesTheEvictionCardShownBefore()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim p = CType(Opened("Form88", Sub() ProgramFixture.ClickMenu(f, "ButtonItem41")), Form88)
+                          p.ToolStripButton1.PerformClick()
+                          p.ComboBox5.Text = "RfProvince" : p.ComboBox7.Text = "RfCity" : p.ComboBox8.Text = "RfCityDist"
+                          p.ComboBox4.Text = "شقة سكنية" : p.ComboBox11.SelectedItem = "آجار" : p.TextBox52.Text = "RfEvictionFlat"
+                          p.ToolStripButton2.PerformClick()
+                          p.Close()
+                          Dim c = CType(Opened("Form154", Sub() ProgramFixture.ClickMenu(f, "ButtonItem48")), Form154)
+                          c.ComboBox1.SelectedIndex = c.ComboBox1.Items.Count - 1
+                          c.TextBox4.Text = "RfEvictionKept"
+                          c.ToolStripButton2.PerformClick()
+                          c.ToolStripButton9.PerformClick()
+                          c.ToolStripButton1.PerformClick()
+                          c.ToolStripButton3.PerformClick()
+                      End Sub)
+        Assert.Single(Rows("select * from drarador32 where taa15 = 'RfEvictionKept'"))
+    End Sub
+
     ' A new property payment voucher (Form158) is stored when its number box was left before the save (leaving it
     ' looked the proposed number up, found no voucher, and the save then wrote nothing).
     <Fact>
