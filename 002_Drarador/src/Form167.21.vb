@@ -1351,6 +1351,7 @@ Partial Public Class Form167
                 ElseIf tem2820 = 3 Then
                     Textbox37_str.Alignment = StringAlignment.Near
                 End If
+                aa = Val(Label29.Text) + Val(TextBox17.Text.Trim)
                 If tem2720 = 1 Then
                     g.DrawString(aa, font_TextBox37, Brushes.Black,
         New RectangleF(tem2760, tem2750, tem2730, tem2740), Textbox37_str)
