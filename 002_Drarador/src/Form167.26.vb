@@ -1012,8 +1012,8 @@ Partial Public Class Form167
 
         Next
         Dim mprsc As Decimal = TextBox17.Text.Trim * TextBox1.Text.Trim
-        Dim msdc As Decimal = Label2.Text * TextBox1.Text.Trim
-        Dim mtdc As Decimal = TextBox8.Text.Trim * TextBox1.Text.Trim
+        Dim msdc As Decimal = desc * TextBox1.Text.Trim
+        Dim mtdc As Decimal = tran * TextBox1.Text.Trim
 
 
         ' The counterpart account depends on KIND_R. i1 always takes TextBox2, even when it is
