@@ -450,8 +450,8 @@ Partial Public Class Form115
             ' with the TextBox1 rate.
             mcur5 = Label22.Text * TextBox1.Text.Trim
             mcur6 = TextBox17.Text.Trim * TextBox1.Text.Trim
-            mcur7 = Label2.Text * TextBox1.Text.Trim
-            mcur8 = TextBox8.Text.Trim * TextBox1.Text.Trim
+            mcur7 = desc * TextBox1.Text.Trim
+            mcur8 = tran * TextBox1.Text.Trim
             mcur9 = Val(Label22.Text) * TextBox1.Text.Trim
             mcur10 = Label16.Text * TextBox1.Text.Trim
 
