@@ -1137,8 +1137,8 @@ Partial Public Class Form176
             ' at a rate of 3 gives total_dis = 1200. These are text-to-number conversions, so a
             ' non-numeric field raises and the Catch skips every remaining step.
             total_dis = TextBox17.Text.Trim * TextBox1.Text.Trim
-            total_desc = (Label2.Text * TextBox1.Text.Trim)
-            total_tran = TextBox8.Text.Trim * TextBox1.Text.Trim
+            total_desc = (desc * TextBox1.Text.Trim)
+            total_tran = tran * TextBox1.Text.Trim
             total_made = Label25.Text.Trim * TextBox1.Text.Trim
             total_cost = Label22.Text * TextBox1.Text.Trim
 
