@@ -309,8 +309,8 @@ Partial Public Class Form241
             ' at rate 3.75 gives prof1 = 4312.5.
             Cost3 = Label22.Text * TextBox1.Text.Trim()
             prof1 = TextBox17.Text.Trim() * TextBox1.Text.Trim()
-            cost2 = Label2.Text * TextBox1.Text.Trim()
-            tran1 = TextBox8.Text.Trim() * TextBox1.Text.Trim()
+            cost2 = desc * TextBox1.Text.Trim()
+            tran1 = tran * TextBox1.Text.Trim()
             cost1 = Label16.Text * TextBox1.Text.Trim()
 
             ' Daily entries are booked against the supplier, or against the cash box (ComboBox4)
