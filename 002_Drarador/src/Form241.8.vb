@@ -445,13 +445,14 @@ Partial Public Class Form241
             Next
             Dim caxb1, caxb2, caxb3, caxb4, caxb5 As Decimal
             ' Header totals are multiplied by the TextBox1 rate through implicit string-to-number
-            ' conversion, so an empty or non-numeric text throws here. caxb1 is the goods total,
+            ' conversion, so an empty or non-numeric text throws here (the discount and freight
+            ' come from desc and tran, "0" for an empty box). caxb1 is the goods total,
             ' caxb2 the invoice total, caxb3 the discount, caxb4 freight and caxb5 VAT. For
             ' example, 200 * 3.75 = 750.
             caxb1 = Label22.Text * TextBox1.Text.Trim
             caxb2 = TextBox17.Text.Trim * TextBox1.Text.Trim
-            caxb3 = Label2.Text * TextBox1.Text.Trim
-            caxb4 = TextBox8.Text.Trim * TextBox1.Text.Trim
+            caxb3 = desc * TextBox1.Text.Trim
+            caxb4 = tran * TextBox1.Text.Trim
 
             caxb5 = Label16.Text * TextBox1.Text.Trim
             ' With no supplier name, the counterparty daily entry goes to the cash box account
