@@ -687,8 +687,8 @@ Partial Public Class Form251
             ' These multiplications convert control text to numbers implicitly. Every amount
             ' posted below is therefore in local currency, at the rate in TextBox1. For example, a
             ' total of 500 at 3.75 gives eeee1 = 1875.
-            dd = Label2.Text * TextBox1.Text.Trim
-            dd6 = TextBox8.Text.Trim * TextBox1.Text.Trim
+            dd = desc * TextBox1.Text.Trim
+            dd6 = tran * TextBox1.Text.Trim
 
             sa31 = Label22.Text.Trim * TextBox1.Text.Trim
             sa32 = Label25.Text.Trim * TextBox1.Text.Trim
