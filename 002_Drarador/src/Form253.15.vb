@@ -524,13 +524,13 @@ Partial Public Class form253
             m_count11 = Modify_table(m_count11)
 
             Dim tqm, tqm2, tqm3, tqm4, tqm5, tax1 As Decimal
-            ' Each invoice total is converted with the rate: tqm from TextBox17, tqm2 from Label2,
-            ' tqm3 from TextBox8, tqm4 from Label22 and tqm5 from Label25. These are
-            ' text-to-number conversions and throw on empty or non-numeric text. Only TextBox6 was
-            ' defaulted to "0" above.
+            ' Each invoice total is converted with the rate: tqm from TextBox17, tqm2 from desc
+            ' (Label2), tqm3 from tran (TextBox8), tqm4 from Label22 and tqm5 from Label25. desc
+            ' and tran are "0" for an empty box; the others are text-to-number conversions and
+            ' throw on empty or non-numeric text.
             tqm = TextBox17.Text.Trim * TextBox1.Text.Trim
-            tqm2 = Label2.Text * TextBox1.Text.Trim
-            tqm3 = TextBox8.Text.Trim * TextBox1.Text.Trim
+            tqm2 = desc * TextBox1.Text.Trim
+            tqm3 = tran * TextBox1.Text.Trim
             tqm4 = Label22.Text.Trim * TextBox1.Text.Trim
             tqm5 = Label25.Text.Trim * TextBox1.Text.Trim
             ' mtpx is the name on the main daily entry: the customer for i1, and for i2 the
