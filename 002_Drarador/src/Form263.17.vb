@@ -553,13 +553,14 @@ Partial Public Class Form263
             m_count11 = Modify_table(m_count11)
             m_count11 = Modify_table(m_count11)
 
-            ' All four products convert the text directly, so each source must hold a number.
-            ' Empty text throws here and ends the save in the Catch, with the lines and movements
+            ' The discount and freight come from desc and tran, "0" for an empty box; the other
+            ' two products convert the text directly, so each source must hold a number. Empty
+            ' text throws there and ends the save in the Catch, with the lines and movements
             ' above already written. Example: TextBox17 = 400 and TextBox1 = 3.75 give net_a =
             ' 1500.
             net_a = (TextBox17.Text.Trim * TextBox1.Text.Trim)
-            net_m = (Label2.Text * TextBox1.Text.Trim)
-            net_v = (TextBox8.Text.Trim * TextBox1.Text.Trim)
+            net_m = (desc * TextBox1.Text.Trim)
+            net_v = (tran * TextBox1.Text.Trim)
             net_t = (Label22.Text.Trim * TextBox1.Text.Trim)
             ' mtpx is the party named on the daily rows. For i1 it is the customer in TextBox2;
             ' for i2 it is the customer, or ComboBox4 when TextBox2 is empty. For i18 it keeps its
