@@ -2257,8 +2257,8 @@ Partial Public Class form253
             ' without a branch condition.
             Update_record10("bill2", "gprof", gold_net, "perprof", pre_invoce, "bill125", gold_mmed1, "bnumber", Modify_num(now_number_bill))
             tq2 = TextBox17.Text.Trim * TextBox1.Text.Trim
-            tq3 = Label2.Text * TextBox1.Text.Trim
-            tq4 = TextBox8.Text.Trim * TextBox1.Text.Trim
+            tq3 = desc * TextBox1.Text.Trim
+            tq4 = tran * TextBox1.Text.Trim
             tq5 = Label22.Text.Trim * TextBox1.Text.Trim
             ' For i18, mtpx is not set here and keeps its earlier value.
             If KIND_R = "i1" Then
