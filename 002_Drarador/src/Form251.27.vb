@@ -980,14 +980,18 @@ Partial Public Class Form251
                         ' Image.FromStream needs its stream to stay open for as long as the image
                         ' is in use, so this stream must not be closed or wrapped in Using.
                         Dim rs131 As New MemoryStream(rs130)
+                        Dim oldImg As Image = PictureBox2.Image
                         PictureBox2.Image = Image.FromStream(rs131)
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                     Else
                         Try
                             ' The default picture is wph.jpg under pp1. A missing or unreadable
                             ' file is ignored, and the picture box keeps its previous image.
                             ' Image.FromFile keeps the file locked while the image is in use.
                             Dim rs11 As String = pp1 & "wph.jpg"
+                            Dim oldImg As Image = PictureBox2.Image
                             PictureBox2.Image = Image.FromFile(rs11)
+                            If oldImg IsNot Nothing Then oldImg.Dispose()
                         Catch ex As Exception
                         End Try
                     End If
@@ -1023,7 +1027,9 @@ Partial Public Class Form251
                 End If
                 Try
                     Dim rs11 As String = pp1 & "wph.jpg"
+                    Dim oldImg As Image = PictureBox2.Image
                     PictureBox2.Image = Image.FromFile(rs11)
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                 Catch ex As Exception
                 End Try
             End If
