@@ -1531,7 +1531,9 @@ Partial Public Class Form263
                         ' to stay open for as long as the image is used, and closing it early
                         ' makes later drawing of the image fail.
                         Dim ms As New MemoryStream(mmk)
+                        Dim oldImg As Image = PictureBox2.Image
                         PictureBox2.Image = Image.FromStream(ms)
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
 
                     Else
 
@@ -1544,7 +1546,9 @@ Partial Public Class Form263
                             Dim path As String = pp1 & "wph.jpg"
 
                             ' Image.FromFile keeps wph.jpg locked until the image is disposed.
+                            Dim oldImg As Image = PictureBox2.Image
                             PictureBox2.Image = Image.FromFile(path)
+                            If oldImg IsNot Nothing Then oldImg.Dispose()
                         Catch ex As Exception
 
                         End Try
@@ -1594,7 +1598,9 @@ Partial Public Class Form263
                 Try
                     Dim path As String = pp1 & "wph.jpg"
 
+                    Dim oldImg As Image = PictureBox2.Image
                     PictureBox2.Image = Image.FromFile(path)
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
 
                 Catch ex As Exception
                 End Try
