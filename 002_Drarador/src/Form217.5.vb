@@ -18,7 +18,7 @@ Partial Public Class Form217
             ' Catch leave it at 1.
             Form_Load217 = 1
             serch_name1 = GetSetting("Drarador", "ranom", "flat55", "")
-            If serch_name1 <> "1" And serch_name1 <> "2" And serch_name1 <> "3" Then SaveSetting("Drarador", "ranom", "flat55", 1) : serch1 = "1"
+            If serch_name1 <> "1" And serch_name1 <> "2" And serch_name1 <> "3" Then SaveSetting("Drarador", "ranom", "flat55", 1) : serch1 = "1" : serch_name1 = "1"
 
             If serch_name1 = "1" Then
                 RadioButton6.Checked = True
