@@ -27,6 +27,7 @@ Partial Public Class Form251
             If serch_name1 <> "1" And serch_name1 <> "2" And serch_name1 <> "3" Then
                 SaveSetting("Drarador", "ranom", "flat55", 1)
                 serch1 = "1"
+                serch_name1 = "1"
             End If
 
             If serch_name1 = "1" Then
