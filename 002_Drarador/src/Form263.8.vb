@@ -30,6 +30,7 @@ Partial Public Class Form263
             If Not (serch_name1 = "1" Or serch_name1 = "2" Or serch_name1 = "3") Then
                 SaveSetting("Drarador", "ranom", "flat55", 1)
                 serch1 = "1"
+                serch_name1 = "1"
             End If
 
             If serch_name1 = "1" Then
