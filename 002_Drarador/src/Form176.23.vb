@@ -282,7 +282,9 @@ Partial Public Class Form176
                 ' For example, 12.3456 with "0.00" becomes 12.35.
                 DataGridView1.Rows(xrow).Cells("Column7").Value = CDbl(d_price.ToString(countn))
                 wd3 = brcod(xwar1, wd2)
-                DataGridView1.Rows(xrow).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(xrow).Cells("Column1").Value = wd3
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Nimbus Apps - A2616")
