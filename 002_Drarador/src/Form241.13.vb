@@ -345,7 +345,9 @@ Partial Public Class Form241
                 ' that unit.
                 DataGridView1.Rows(est0r3).Cells("Column7").Value = CDbl(d_price.ToString(countn))
                 wd3 = Brcod(i_kode, wd2)
-                DataGridView1.Rows(est0r3).Cells("Column1").Value = wd3
+                If wd3 IsNot Nothing Then
+                    DataGridView1.Rows(est0r3).Cells("Column1").Value = wd3
+                End If
 
             End If
         Catch ex As Exception
