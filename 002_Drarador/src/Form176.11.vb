@@ -252,7 +252,7 @@ Partial Public Class Form176
                             End If
                             'اعداد عن السعر - كميه العددية 
                             ' راح نضربه بسعر مصنف 
-                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                             DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                             DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
                             DataGridView1.Rows(mow_data1_row).Cells("Column25").Value = data_row11("trem33")
@@ -360,7 +360,7 @@ Partial Public Class Form176
                             End If
                             'اعداد عن السعر - كميه العددية 
                             ' راح نضربه بسعر مصنف 
-                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                            DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                             DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                             DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
                             DataGridView1.Rows(mow_data1_row).Cells("Column25").Value = data_row11("trem33")
