@@ -245,10 +245,7 @@ Partial Public Class Form103
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column11").Value = ComboBox2.Text
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column18").Value = ComboBox13.Text
                                             unit_2 = Val(data_row14("trem27"))
-                                            ' The multiplier comes from Column3 of row uu, which
-                                            ' this method never sets, not from the line being
-                                            ' filled.
-                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column26").Value = Location_i(data_row14("mnumber"), ComboBox2.Text)
@@ -369,7 +366,7 @@ Partial Public Class Form103
                                     DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                                     DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
                                     unit_2 = Val(data_row11("trem27"))
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                                     DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column26").Value = Location_i(data_row11("mnumber"), ComboBox2.Text)
@@ -670,7 +667,7 @@ Partial Public Class Form103
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column11").Value = ComboBox2.Text
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column18").Value = ComboBox13.Text
                                             unit_2 = Val(data_row14("trem27"))
-                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column26").Value = Location_i(data_row14("mnumber"), ComboBox2.Text)
@@ -768,7 +765,7 @@ Partial Public Class Form103
                                     DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                                     DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
                                     unit_2 = Val(data_row11("trem27"))
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                                     DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column25").Value = data_row11("trem33")
