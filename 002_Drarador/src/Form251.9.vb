@@ -248,7 +248,7 @@ Partial Public Class Form251
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column11").Value = ComboBox2.Text
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column18").Value = ComboBox13.Text
                                         unit_2 = (Val(data_row14("trem27")))
-                                        DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                        DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
 
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
@@ -382,7 +382,7 @@ Partial Public Class Form251
                                 DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                                 DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
                                 unit_2 = (Val(data_row11("trem27")))
-                                DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
 
                                 DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                 DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
@@ -690,7 +690,7 @@ Partial Public Class Form251
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column11").Value = ComboBox2.Text
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column18").Value = ComboBox13.Text
                                         unit_2 = (Val(data_row14("trem27")))
-                                        DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                        DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
 
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
@@ -810,7 +810,7 @@ Partial Public Class Form251
                                 DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                                 DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
                                 unit_2 = (Val(data_row11("trem27")))
-                                DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
 
                                 DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                 DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
