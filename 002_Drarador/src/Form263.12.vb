@@ -269,9 +269,9 @@ Partial Public Class Form263
                                         '____________unit
 
                                         unit_2 = Val(data_row14("trem27"))
-                                        ' Column5 is trem27 times the Column3 of row uu, for
+                                        ' Column5 is trem27 times the line's Column3, for
                                         ' example 12 × 2 = 24.
-                                        DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                        DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
 
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
@@ -431,7 +431,7 @@ Partial Public Class Form263
                                 '____________unit
 
                                 unit_2 = Val(data_row11("trem27"))
-                                DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
 
                                 DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                 DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
@@ -764,7 +764,7 @@ Partial Public Class Form263
                                             '____________unit
 
                                             unit_2 = Val(data_row14("trem27"))
-                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
 
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
@@ -892,7 +892,7 @@ Partial Public Class Form263
                                     '____________unit
 
                                     unit_2 = Val(data_row11("trem27"))
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
 
                                     DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
