@@ -263,9 +263,7 @@ Partial Public Class form253
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column11").Value = ComboBox2.Text
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column18").Value = ComboBox13.Text
                                             unit_2 = Val(data_row14("trem27"))
-                                            ' The multiplier is Column3 of row uu, not of the row
-                                            ' being filled.
-                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column26").Value = Location_i(data_row14("mnumber"), ComboBox2.Text)
@@ -432,7 +430,7 @@ Partial Public Class form253
                                     DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
 
                                     unit_2 = Val(data_row11("trem27"))
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
 
 
                                     DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
@@ -765,8 +763,7 @@ Partial Public Class form253
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column11").Value = ComboBox2.Text
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column18").Value = ComboBox13.Text
                                             unit_2 = Val(data_row14("trem27"))
-                                            ' As above, the multiplier is Column3 of row uu.
-                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                            DataGridView1.Rows(mow_data1_row1).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row1).Cells("Column3").Value
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column6").Value = data_row14("trem8")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column20").Value = data_row14("trem26")
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column26").Value = Location_i(data_row14("mnumber"), ComboBox2.Text)
@@ -903,7 +900,7 @@ Partial Public Class form253
                                     DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                                     DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
                                     unit_2 = Val(data_row11("trem27"))
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column5").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                                     DataGridView1.Rows(mow_data1_row).Cells("Column6").Value = data_row11("trem8")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column20").Value = data_row11("trem26")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column25").Value = data_row11("trem33")
