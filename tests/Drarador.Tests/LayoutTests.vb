@@ -137,6 +137,45 @@ Public Class LayoutTests
                                        End Sub))
     End Sub
 
+    ' Invoices > quotation (Form167): every item ticked in the search panel goes into the quotation's lines, not only
+    ' the first two.
+    <Fact>
+    Public Sub TheQuotationSearchPanelAddsEveryTickedItem()
+        Dim f = Company()
+        For Each item In {"2212 B22 مسطرة", "2213 B22 ممحاة"}
+            If Rows("select * from treetable1 where mnumber = '" & item.Substring(0, 4) & "'").Count = 0 Then
+                WithScreens(Sub(boxes)
+                                Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                                d.TabControl1.SelectedTab = d.TabPage3
+                                Application.DoEvents()
+                                d.ToolStripButton1.PerformClick()
+                                d.TextBox19.Text = item.Substring(0, 4) : d.TextBox18.Text = item.Substring(5) : d.TextBox6.Text = "2.5"
+                                d.ComboBox7.Text = CStr(Rows("select * from treetable where anumber = '2203'").Single()("acom"))
+                                d.ToolStripButton2.PerformClick()
+                            End Sub)
+            End If
+        Next
+        WithAccounts(Sub() WithScreens(Sub(boxes)
+                                           Dim quote = CType(Opened("Form167", Sub() ProgramFixture.ClickMenu(f, "ButtonItem54")), Form167)
+                                           quote.ToolStripMenuItem30.PerformClick()
+                                           quote.RadioButton9.Checked = True
+                                           quote.TextBox10.Text = "B22"
+                                           Application.DoEvents()
+                                           Dim found = quote.DataGridView2.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells("Column54").Value) <> "").ToList()
+                                           Assert.True(found.Count >= 3, String.Join(" | ", boxes.Texts))
+                                           Dim codes = found.Select(Function(r) CStr(r.Cells("Column54").Value)).ToList()
+                                           For Each r In found
+                                               r.Cells("Column53").Value = True
+                                           Next
+                                           quote.Button1.PerformClick()
+                                           Application.DoEvents()
+                                           Dim lines = quote.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Column1").Value)).ToList()
+                                           For Each code In codes
+                                               Assert.True(lines.Contains(code), code & ": " & String.Join(",", lines) & " / " & String.Join(" | ", boxes.Texts))
+                                           Next
+                                       End Sub))
+    End Sub
+
     ' Stores > price list (Form43): the items listed are ticked, and Print stages the ticked rows and opens the preview.
     <Fact>
     Public Sub ThePriceListPrintsTheTickedItems()
