@@ -882,7 +882,7 @@ Partial Public Class Form143
                         total_ye = (Val((DataGridView1.Rows(i).Cells("Column3").Value)) + Val((DataGridView1.Rows(i).Cells("Column14").Value))) * s1
 
                         pro1 = DataGridView1.Rows(i).Cells("Column7").Value / s1
-                        pro2 = DataGridView1.Rows(i).Cells("Column9").Value / s1
+                        pro2 = DataGridView1.Rows(i).Cells("Column9").Value
                         pro4 = end4 * s1
                         prof = ((pro2 - pro4) * DataGridView1.Rows(i).Cells("Column3").Value)
                         total_profit += prof
@@ -901,7 +901,7 @@ Partial Public Class Form143
                         total_ye = (Val((DataGridView1.Rows(i).Cells("Column3").Value)) + Val((DataGridView1.Rows(i).Cells("Column14").Value))) * s2
 
                         pro1 = DataGridView1.Rows(i).Cells("Column7").Value / s2
-                        pro2 = DataGridView1.Rows(i).Cells("Column9").Value / s2
+                        pro2 = DataGridView1.Rows(i).Cells("Column9").Value
                         pro4 = end4 * s2
                         prof = ((pro2 - pro4) * DataGridView1.Rows(i).Cells("Column3").Value)
                         total_profit += prof
