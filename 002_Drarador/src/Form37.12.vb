@@ -119,8 +119,16 @@ Partial Public Class Form37
 
                 ' sub77 stays 0 when t4 matches none of the three units.
                 Dim sub77 As Decimal
+                Dim uc As Decimal = cost
+                If fsr01 = t4 Then
+                    uc = cost
+                ElseIf fsr02 = t4 Then
+                    uc = cost * consoo
+                ElseIf fsr03 = t4 Then
+                    uc = cost * consoo2
+                End If
                 ' Levels "0" to "5" each read their own price column per unit. With pricing "0"
-                ' that value is the price itself. With "1" it is a percent markup on cost, e.g.
+                ' that value is the price itself. With "1" it is a percent markup on unit t4's cost, e.g.
                 ' cost 80 and 25 gives 100. Where cost is 0 or less, the price is 0.
                 If t3 = "0" Then
 
@@ -136,7 +144,7 @@ Partial Public Class Form37
                         d_price = sub77
                     ElseIf data_row12("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + (cost * sub77) / 100
+                            d_price = uc + (uc * sub77) / 100
                         Else
                             d_price = 0.0
                         End If
@@ -156,7 +164,7 @@ Partial Public Class Form37
                         d_price = sub77
                     ElseIf data_row12("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + (cost * sub77) / 100
+                            d_price = uc + (uc * sub77) / 100
                         Else
                             d_price = 0.0
                         End If
@@ -176,7 +184,7 @@ Partial Public Class Form37
                         d_price = sub77
                     ElseIf data_row12("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + (cost * sub77) / 100
+                            d_price = uc + (uc * sub77) / 100
                         Else
                             d_price = 0.0
                         End If
@@ -196,7 +204,7 @@ Partial Public Class Form37
                         d_price = sub77
                     ElseIf data_row12("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + (cost * sub77) / 100
+                            d_price = uc + (uc * sub77) / 100
                         Else
                             d_price = 0.0
                         End If
@@ -216,7 +224,7 @@ Partial Public Class Form37
                         d_price = sub77
                     ElseIf data_row12("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + (cost * sub77) / 100
+                            d_price = uc + (uc * sub77) / 100
                         Else
                             d_price = 0.0
                         End If
@@ -236,7 +244,7 @@ Partial Public Class Form37
                         d_price = sub77
                     ElseIf data_row12("pricing") = "1" Then
                         If cost > 0 Then
-                            d_price = cost + (cost * sub77) / 100
+                            d_price = uc + (uc * sub77) / 100
                         Else
                             d_price = 0.0
                         End If
