@@ -604,7 +604,7 @@ Partial Public Class Form217
                                     DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                     colun8.Value = data_row1("unite1")
                                     colun22.Value = data_row1("trem25")
-                                ElseIf wd3 = data_row1("unite2").ToString.Trim Or wd3 = data_row1("trem28").ToString.Trim Then
+                                ElseIf wd3 <> "" And (wd3 = data_row1("unite2").ToString.Trim Or wd3 = data_row1("trem28").ToString.Trim) Then
                                     If data_row1("trem10") <> "" Then
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem10")
                                     Else
@@ -613,7 +613,7 @@ Partial Public Class Form217
 
                                     colun8.Value = data_row1("unite2")
                                     colun22.Value = data_row1("trem28")
-                                ElseIf wd3 = data_row1("unite3") Or wd3 = data_row1("trem29").ToString.Trim Then
+                                ElseIf wd3 <> "" And (wd3 = data_row1("unite3") Or wd3 = data_row1("trem29").ToString.Trim) Then
                                     If data_row1("trem11").ToString.Trim <> "" Then
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem11")
                                     Else
