@@ -1076,14 +1076,14 @@ Partial Public Class Form115
                                 If wd3 = data_row1("unite1") Then
                                     DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                     pc1.Value = data_row1("unite1")
-                                ElseIf wd3 = data_row1("unite2").ToString.Trim Then
+                                ElseIf wd3 <> "" And wd3 = data_row1("unite2").ToString.Trim Then
                                     If data_row1("trem10") <> "" Then
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem10")
                                     Else
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                     End If
                                     pc1.Value = data_row1("unite2")
-                                ElseIf wd3 = data_row1("unite3") Then
+                                ElseIf wd3 <> "" And wd3 = data_row1("unite3") Then
                                     If data_row1("trem11").ToString.Trim <> "" Then
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem11")
                                     Else
@@ -1171,9 +1171,8 @@ Partial Public Class Form115
                                         pc1.Items.Add(data_row1("unite3"))
                                     End If
 
-                                    ' A blank earlier unit selects unite1. A unit matching none of
-                                    ' the three leaves Column1 as mnumber and does not reassign
-                                    ' the unit.
+                                    ' A blank earlier unit, or one matching none of the three,
+                                    ' selects unite1.
                                     If wd3 = "" Then
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                         pc1.Value = data_row1("unite1")
@@ -1194,6 +1193,9 @@ Partial Public Class Form115
                                             DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                         End If
                                         pc1.Value = data_row1("unite3")
+                                    Else
+                                        DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
+                                        pc1.Value = data_row1("unite1")
                                     End If
 
                                     If data_row1("trem66") = "1" Then
