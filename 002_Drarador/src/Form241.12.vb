@@ -1125,14 +1125,14 @@ Partial Public Class Form241
                                     If wd3 = data_row1("unite1") Then
                                         DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                         d_ccel.Value = data_row1("unite1")
-                                    ElseIf wd3 = data_row1("unite2").ToString.Trim Then
+                                    ElseIf wd3 <> "" And wd3 = data_row1("unite2").ToString.Trim Then
                                         If data_row1("trem10") <> "" Then
                                             DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem10")
                                         Else
                                             DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                         End If
                                         d_ccel.Value = data_row1("unite2")
-                                    ElseIf wd3 = data_row1("unite3") Then
+                                    ElseIf wd3 <> "" And wd3 = data_row1("unite3") Then
                                         If data_row1("trem11").ToString.Trim <> "" Then
                                             DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("trem11")
                                         Else
@@ -1227,10 +1227,8 @@ Partial Public Class Form241
                                             d_ccel.Items.Add(data_row1("unite3"))
                                         End If
 
-                                        ' An empty previous unit selects unite1. A non-empty
-                                        ' one that matches none of the three units leaves the
-                                        ' unit cell as it was, and Column1 keeps mnumber from
-                                        ' above.
+                                        ' An empty previous unit, or one that matches none of
+                                        ' the three units, selects unite1.
                                         If wd3 = "" Then
                                             DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                             d_ccel.Value = data_row1("unite1")
@@ -1251,6 +1249,9 @@ Partial Public Class Form241
                                                 DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                             End If
                                             d_ccel.Value = data_row1("unite3")
+                                        Else
+                                            DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
+                                            d_ccel.Value = data_row1("unite1")
                                         End If
 
                                         If data_row1("trem66") = "1" Then
