@@ -567,10 +567,8 @@ Partial Public Class Form177
                                         combobox12345.Items.Add(data_row1("trem25"))
                                         If data_row1("trem28") <> "" Then combobox12345.Items.Add(data_row1("trem28"))
                                         If data_row1("trem29") <> "" Then combobox12345.Items.Add(data_row1("trem29"))
-                                        ' With no unit chosen yet, the row starts on unite1.
-                                        ' If the old unit matches none of the item's units, no
-                                        ' branch here runs: no unit is selected, and Column1
-                                        ' keeps the mnumber set above when pricing runs.
+                                        ' With no unit chosen yet, or one that matches none of
+                                        ' the item's units, the row starts on unite1.
                                         If wd3 = "" Then
                                             DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
                                             combobox123.Value = data_row1("unite1")
@@ -596,6 +594,10 @@ Partial Public Class Form177
                                             End If
                                             combobox123.Value = data_row1("unite3")
                                             combobox12345.Value = data_row1("trem29")
+                                        Else
+                                            DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
+                                            combobox123.Value = data_row1("unite1")
+                                            combobox12345.Value = data_row1("trem25")
                                         End If
                                         Get_price_un(DataGridView1.Rows(uu).Cells("Column2").Value, ComboBox6.Text, DataGridView1.Rows(uu).Cells("Column4").Value, DataGridView1.Rows(uu).Cells("Column1").Value)
                                         DataGridView1.Rows(uu).Cells("Column7").Value = d_price
