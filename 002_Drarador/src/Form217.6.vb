@@ -714,6 +714,10 @@ Partial Public Class Form217
                                         End If
                                         colun8.Value = data_row1("unite3")
                                         colun22.Value = data_row1("trem29")
+                                    Else
+                                        DataGridView1.Rows(uu).Cells("Column1").Value = data_row1("mnumber")
+                                        colun8.Value = data_row1("unite1")
+                                        colun22.Value = data_row1("trem25")
                                     End If
 
                                     DataGridView1.Rows(uu).Cells("Column2").Value = data_row1("mname")
