@@ -123,7 +123,7 @@ Partial Public Class Form143
                     ' quantity was already floored to 1 above, so a blank quantity gives a
                     ' total equal to the unit price.
                     DataGridView1.Rows(mow_data1_row).Cells("Column10").Value = d_price * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
-                    DataGridView1.Rows(mow_data1_row).Cells("Column17").Value = ComboBox2.Text
+                    DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                     DataGridView1.Rows(mow_data1_row).Cells("Column18").Value = ComboBox13.Text
                     ' Val turns a blank or non-numeric trem27 into 0. The Column24 calculation
                     ' below relies on that 0 to choose its fallback.
