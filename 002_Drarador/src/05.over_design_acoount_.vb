@@ -17,7 +17,7 @@ Public Class Form25
     Private x12, x22, x11, x21, enddate, strtdate As String
     Private chek, kdeb, kcre, ldeb, lcre, lrat, acoex As Integer
 
-    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     ''' <summary>
     ''' Empties the whole named table over Module1.CSUD. The name is joined into the SQL, so it must
     ''' be a plain table name.
