@@ -283,7 +283,7 @@ Partial Public Class Form115
     ''' returns the previous layout handle, or zero on failure. Declare Auto lets the runtime pick
     ''' the ANSI or Unicode entry point.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
     Private image01 As Image
 
