@@ -18,7 +18,7 @@ Public Class Form24
     ''' confirming updates the existing row.
     ''' </summary>
     Dim ex As Integer
-    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
 
     Private Sub Form24_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
