@@ -27,7 +27,7 @@ Public Class Form33
     Private strtdate As String
     Private enddate As String
     Private mnuColoring As New MenuColoring
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
 #Region " كود النموذج "
 
