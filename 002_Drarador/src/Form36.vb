@@ -12,7 +12,7 @@ Public Class Form36
     Dim oCmd As SqlCommand
     Dim data_row As DataRow
     Dim strSQL, name1 As String
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     Dim matkin, kk, i, matex As Integer
 
     Dim data_adapter20, data_adapter6, data_adapter5, data_adapter4, data_adapter3, data_adapter2, data_adapter1 As SqlDataAdapter
