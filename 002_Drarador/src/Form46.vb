@@ -20,7 +20,7 @@ Public Class Form46
     Dim kl, i As Integer
     Dim matex, mm As Integer
     Dim ll3 As Decimal
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     Dim lang As Long
 
 #End Region
