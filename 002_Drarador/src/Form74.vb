@@ -248,6 +248,6 @@ Partial Public Class Form74
     ''' API returns the handle of the layout that was active before, or zero if it fails. A Declare
     ''' inside a class is implicitly Shared, so no instance of this form is needed to call it.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
 End Class
