@@ -310,10 +310,9 @@ Partial Public Class Form90
     ''' <summary>
     ''' Declare statements are implicitly Shared, so this can be called without a Form90 instance.
     ''' It calls the Win32 user32 routine that switches the calling thread's active input keyboard
-    ''' layout to the given layout handle. The flags value controls how the layout is activated. The
-    ''' VB Long parameters are 64-bit on every platform.
+    ''' layout to the given layout handle. The flags value controls how the layout is activated.
     ''' </summary>
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
 #End Region
 End Class
