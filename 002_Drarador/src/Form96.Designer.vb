@@ -170,7 +170,7 @@ Partial Class Form96
     Private mhm2 As String
     Private kindd1 As Integer
 
-    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
     Public Sub New()
         InitializeComponent()
