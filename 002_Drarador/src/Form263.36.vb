@@ -39,7 +39,7 @@ Partial Public Class Form263
                         If btm = "1" Then
                             strSQL20 = "select * from billt1 where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                         ElseIf btm = 2 Then
-                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
                         End If
                         data_adapter20 = New SqlDataAdapter(strSQL20, CSUD)
                         data_adapter20.SelectCommand.Parameters.AddWithValue("@bname", user_name)
@@ -49,9 +49,8 @@ Partial Public Class Form263
                         data_adapter20.Fill(data_set20)
                         kk20 = data_set20.Tables(0).Rows.Count - 1
                         If kk20 >= 0 Then
-                            ' The list is ordered by ascending bnumber and the last row is taken
-                            ' in both directions. With "<" that is the nearest lower invoice
-                            ' number.
+                            ' The last row is taken: with "<" (ascending) that is the nearest
+                            ' lower invoice number, with ">" (descending) the nearest higher one.
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
                         Else
