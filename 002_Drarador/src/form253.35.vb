@@ -39,13 +39,13 @@ Partial Public Class form253
                     data_row19 = data_set19.Tables(0).Rows(kk19)
                     If user_name <> data_row19.Item("bname") Then
                         If btm = "1" Then
-                            ' Ascending order with the last row taken gives different picks: with
-                            ' own invoices 3, 5 and 9 and a request for 6, btm "1" lands on 5
-                            ' (nearest lower) and btm 2 lands on 9 (the highest, not the nearest
-                            ' higher). Only invoices at or below the user's rank are candidates.
+                            ' The last row is taken: with own invoices 3, 5, 8 and 9 and a request
+                            ' for 6, btm "1" (ascending) lands on 5 (nearest lower) and btm 2
+                            ' (descending) on 8 (nearest higher). Only invoices at or below the
+                            ' user's rank are candidates.
                             strSQL20 = "select * from billt1 where bname = @bname and bnumber < @bnumber and brank <= @brank order by bnumber"
                         ElseIf btm = 2 Then
-                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber"
+                            strSQL20 = "select * from billt1 where bname = @bname and bnumber > @bnumber and brank <= @brank order by bnumber desc"
                         End If
                         data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
                         data_adapter20.SelectCommand.Parameters.AddWithValue("@bname", If(user_name, ""))
