@@ -153,7 +153,9 @@ Partial Public Class Form176
                     Else
                         sum_total = Val(Label22.Text) - Val(TextBox40.Text) - (Val(Label33.Text) - (Val(Label33.Text) / Val(TextBox18.Text))) - Val(TextBox17.Text)
                     End If
+                    ttr = "1"
                     TextBox6.Text = CDbl(sum_total.ToString(countn))
+                    ttr = "0"
                 Else
                     ' Resetting TextBox18 fires its own handler, which runs Tut.
                     TextBox18.Text = "0"
