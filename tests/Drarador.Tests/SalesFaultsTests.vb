@@ -8,7 +8,8 @@ Imports System.Reflection
 ' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item. The industrial sales
-' invoice (Form130) saved again and with a mistyped rate.
+' invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's (Form143) line in a second
+' unit.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -327,6 +328,49 @@ Public Class SalesFaultsTests
         Tool(inv, "ToolStripButton2").PerformClick()
         Application.DoEvents()
         Assert.Equal(before, {Rows("select * from history").Count, Rows("select * from drarador36").Count})
+    End Sub
+
+    ' An order (Form143) line sold in the item's second unit (a box of 12, B34W, typed by the box's code B34X) stores the
+    ' line's profit in that unit: with no cost yet, its price times the quantity (it stored the price / 12).
+    <Fact>
+    Public Sub AnOrderLineInTheSecondUnitStoresItsProfit()
+        UnitItem("B34W", "قلم علبة ب34", "قطعة", "علبة", "B34X", "12")
+        Dim order = Open("Form143", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0409"))
+        Dim g = Ctl(Of DataGridView)(order, "DataGridView1")
+        Line(order, "B34X", "1")
+        Assert.Equal("علبة", g.Rows(0).Cells("Column4").Value & "")
+        Dim price = Val(g.Rows(0).Cells("Column9").Value)
+        Assert.True(price > 0, "no price: " & String.Join(" // ", boxes.Texts))
+        Tool(order, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        If Ctl(Of GroupBox)(order, "GroupBox22").Visible Then Ctl(Of Button)(order, "Button8").PerformClick()
+        Application.DoEvents()
+        Dim saved = Rows("select * from billt where amo1 = @p0", "B34X")
+        Assert.True(saved.Count = 1, saved.Count & " rows: " & String.Join(" // ", boxes.Texts))
+        Assert.Equal(price, Val(saved.Single()("profit")))
+    End Sub
+
+    ' An item made in the items directory (Form62) as Item makes one, its first unit unit1 and a second unit of sub1
+    ' pieces under its own code (units made as the units screen, Form194, saves them).
+    Private Sub UnitItem(code As String, name As String, unit1 As String, unit2 As String, code2 As String, sub1 As String)
+        If Rows("select * from treetable1 where mnumber = @p0", code).Count > 0 Then Return
+        For Each u In {unit1, unit2}
+            If Rows("select * from unites where uname = @p0", u).Count = 0 Then
+                Call New Form194().insert_record001("unites", CStr(Rows("select * from unites").Count + 1), u, u, ProgramFixture.User, "", "", "")
+            End If
+        Next
+        Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202"))
+        Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+        Application.DoEvents()
+        Tool(card, "ToolStripButton6").PerformClick()
+        Ctl(Of TextBox)(card, "TextBox19").Text = code : Ctl(Of TextBox)(card, "TextBox18").Text = name
+        Ctl(Of TextBox)(card, "TextBox6").Text = "10"
+        Ctl(Of CheckBox)(card, "CheckBox7").Checked = True
+        Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+        Ctl(Of ComboBox)(card, "ComboBox1").Text = unit1 : Ctl(Of ComboBox)(card, "ComboBox3").Text = unit2
+        Ctl(Of TextBox)(card, "TextBox21").Text = code2 : Ctl(Of TextBox)(card, "TextBox14").Text = sub1
+        Tool(card, "ToolStripButton7").PerformClick()
+        card.Close()
     End Sub
 
     ' Form130 shown as the account statement shows it, with the invoice number handed over in number ("" for a new one);
