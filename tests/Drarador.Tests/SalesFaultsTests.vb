@@ -9,7 +9,7 @@ Imports System.Reflection
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item. The industrial sales
 ' invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's (Form143) line in a second
-' unit.
+' unit, and an order's remaining amount typed with the divisor discount.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -348,6 +348,25 @@ Public Class SalesFaultsTests
         Dim saved = Rows("select * from billt where amo1 = @p0", "B34X")
         Assert.True(saved.Count = 1, saved.Count & " rows: " & String.Join(" // ", boxes.Texts))
         Assert.Equal(price, Val(saved.Single()("profit")))
+    End Sub
+
+    ' An order (Form143) with the divisor discount (RadioButton4, TextBox18 2) and the remaining amount typed (TextBox17):
+    ' the paid box (TextBox6) takes what is left after the discount and the remaining stays as typed. The paid box's
+    ' handler wrote the remaining back without the discount, and the two handlers fed each other until the stack ran out.
+    <Fact>
+    Public Sub AnOrderWithTheDivisorDiscountKeepsTheRemainingTyped()
+        UnitItem("B34W", "قلم علبة ب34", "قطعة", "علبة", "B34X", "12")
+        Dim order = Open("Form143", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0409"))
+        Line(order, "B34W", "2")
+        Ctl(Of RadioButton)(order, "RadioButton4").Checked = True
+        Ctl(Of TextBox)(order, "TextBox18").Text = "2"
+        Application.DoEvents()
+        Dim l = Function(n As String) Val(Ctl(Of Label)(order, n).Text)
+        Ctl(Of TextBox)(order, "TextBox17").Text = "3"
+        Application.DoEvents()
+        Assert.Equal("3", Ctl(Of TextBox)(order, "TextBox17").Text)
+        Dim left = l("Label22") - l("Label23") - (l("Label33") - l("Label33") / 2) - 3 + If(bas37 = "1", l("Label25"), 0)
+        Assert.True(l("Label22") > 0 And left = Val(Ctl(Of TextBox)(order, "TextBox6").Text), left & " / " & Ctl(Of TextBox)(order, "TextBox6").Text & ": " & String.Join(" // ", boxes.Texts))
     End Sub
 
     ' An item made in the items directory (Form62) as Item makes one, its first unit unit1 and a second unit of sub1
