@@ -39,7 +39,7 @@ Partial Public Class Form16
     Dim d As String
     Dim cr11 As Integer
     Dim i_n1, i_n2, i_n3 As String
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Dim serch_name1 As String
     Dim serch1 As Integer
     Dim Form_Load16 As Integer
@@ -313,6 +313,7 @@ Partial Public Class Form16
             If Not (serch_name1 = "1" Or serch_name1 = "2" Or serch_name1 = "3") Then
                 SaveSetting("Drarador", "ranom", "flat55", 1)
                 serch1 = "1"
+                serch_name1 = "1"
             End If
             If serch_name1 = "1" Then
                 RadioButton6.Checked = True
@@ -545,25 +546,31 @@ Partial Public Class Form16
         Dim SQLcmd As New SqlCommand("INSERT INTO hamzaphp (photo) VALUES (@photo)", connection)
         Select Case t1
             Case ""
-                SQLcmd = New SqlCommand("INSERT INTO hamzaph (photo) VALUES (@photo)", connection)
+                SQLcmd.Parameters.Add("@photo", SqlDbType.VarBinary).Value = DBNull.Value
             Case Else
                 Dim file_name As String = t1
                 Dim s As New FileStream(file_name, FileMode.Open, FileAccess.Read)
                 ' The upper bound is Length - 1, so a 2048-byte file gives an array of exactly
                 ' 2048 bytes. CInt limits the file size to the Integer range.
                 Dim Mb As Byte() = New Byte(CInt(s.Length - 1)) {}
-                s.Read(Mb, 0, Mb.Length)
-                s.Close()
+                Try
+                    s.Read(Mb, 0, Mb.Length)
+                Finally
+                    s.Close()
+                End Try
                 'Create the parameter
                 Dim photo As New SqlParameter("@photo", SqlDbType.VarBinary, Mb.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, Mb)
                 SQLcmd.Parameters.Add(photo)
         End Select
         'Open the connection
         connection.Open()
-        'Execute the sqlcommand
-        SQLcmd.ExecuteNonQuery()
-        'Lastly, close the connection
-        connection.Close()
+        Try
+            'Execute the sqlcommand
+            SQLcmd.ExecuteNonQuery()
+        Finally
+            'Lastly, close the connection
+            connection.Close()
+        End Try
         Exit Sub
     End Sub
     Sub update_record(ByVal table_name As String, ByVal t1 As String)
@@ -593,9 +600,13 @@ Partial Public Class Form16
         Dim connection As SqlConnection
         connection = New SqlConnection(CSUD)
         connection.Open()
-        Dim data_adapter As New SqlDataAdapter(strsql, CSUD)
+        Dim data_adapter As New SqlDataAdapter(strsql, connection)
         Dim data_set As New DataSet
-        data_adapter.Fill(data_set)
+        Try
+            data_adapter.Fill(data_set)
+        Finally
+            connection.Close()
+        End Try
         Dim kk As Integer = data_set.Tables(0).Rows.Count - 1
         If kk >= 0 Then
             For i As Integer = 0 To kk
