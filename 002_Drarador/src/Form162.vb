@@ -57,7 +57,7 @@ Public Class Form162
     ''' <summary>
     ''' Index of the row last found by Button5.
     ''' </summary>
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Dim cr11 As Integer
     Dim it As Integer
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
@@ -144,6 +144,7 @@ Public Class Form162
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             kk4 = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
 
             If kk4 = 0 Then
                 Dim bytes() As Byte = data_set4.Tables(0).Rows(kk4).Item("photo")
@@ -155,13 +156,14 @@ Public Class Form162
                 ' pp1 is joined to the file name as is, so it must end with a path separator.
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
 
             Dim ms2 As New MemoryStream
             ' RawFormat saves in the format the image was decoded from, so a JPEG stays a JPEG.
             PictureBox1.Image.Save(ms2, PictureBox1.Image.RawFormat)
 
             ' The array is taken before Close and stays usable after the stream is closed.
-            Dim data_ms2() As Byte = ms2.GetBuffer
+            Dim data_ms2() As Byte = ms2.ToArray
             ms2.Close()
 
             Dim cnPhoto2 As New SqlClient.SqlConnection(CSUD)
@@ -171,8 +173,11 @@ Public Class Form162
 
             photoPhoto2.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = data_ms2
             cnPhoto2.Open()
-            photoPhoto2.ExecuteNonQuery()
-            cnPhoto2.Close()
+            Try
+                photoPhoto2.ExecuteNonQuery()
+            Finally
+                cnPhoto2.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5475")
@@ -308,6 +313,7 @@ Public Class Form162
                 MsgBox("عذراً أنت لا تملك صلاحية الدخول إلى سجل نشاط المستخدمين", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
                 Me.Close()
+                Exit Sub
 
             End If
             ' This screen's own opening and closing are written to libraa21, the table it queries,
@@ -382,7 +388,7 @@ Public Class Form162
                         ComboBox4.Items.Add("عرض الكل")
                         ComboBox4.Items.Add("دليل الحسابات")
                     ElseIf close_lan = "2" Then
-                        ComboBox4.Items.Add("Show All")
+                        ComboBox4.Items.Add("عرض الكل")
                         ComboBox4.Items.Add("Accounts tree")
                     End If
                 ElseIf n = 1 Then
@@ -517,9 +523,9 @@ Public Class Form162
             ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox1.Text = "عرض الكل" And ComboBox2.Text = "عرض الكل" And ComboBox4.Text = "عرض الكل" Then
                 If TextBox1.Text.Trim <> "" Then
                     ser12 = Val(TextBox1.Text.Trim)
-                    strSQL2 = "select * from libraa21 where taa05 = @branch and taa12 = @num order by taa02,taa04"
+                    strSQL2 = "select * from libraa21 where " & If(close_lan = "2", "taa11", "taa10") & " = @branch and taa12 = @num order by taa02,taa04"
                 Else
-                    strSQL2 = "select * from libraa21 where taa05 = @branch and taa02 >= @from and taa02 <= @to order by taa02,taa04"
+                    strSQL2 = "select * from libraa21 where " & If(close_lan = "2", "taa11", "taa10") & " = @branch and taa02 >= @from and taa02 <= @to order by taa02,taa04"
                 End If
             ElseIf ComboBox1.Text <> "عرض الكل" And ComboBox2.Text = "عرض الكل" And ComboBox4.Text = "عرض الكل" Then
                 strSQL2 = "select * from libraa21 where taa05 = @user and taa02 >= @from and taa02 <= @to order by taa02,taa04"
