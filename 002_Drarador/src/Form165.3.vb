@@ -34,7 +34,7 @@ Partial Public Class Form165
 
     Dim cr11 As Integer
     Dim i_n1, i_n2, i_n3, i_n4, i_n5 As String
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         ' The button caption holds the show/hide state, so both branches depend on these exact
@@ -76,14 +76,14 @@ Partial Public Class Form165
 
             ' Label36 and Label43 are checked the same way against their three partial labels, and
             ' one of each flag pair becomes visible.
-            If Val(CDbl(Label36.Text.Trim)) = Val(CDbl(Label32.Text.Trim)) + Val(CDbl(Label31.Text.Trim)) + Val(CDbl(Label30.Text.Trim)) Then
+            If CDec(Label36.Text.Trim) = CDec(Label32.Text.Trim) + CDec(Label31.Text.Trim) + CDec(Label30.Text.Trim) Then
                 Label47.Visible = True
                 Label46.Visible = False
             Else
                 Label47.Visible = False
                 Label46.Visible = True
             End If
-            If Val(CDbl(Label43.Text.Trim)) = Val(CDbl(Label42.Text.Trim)) + Val(CDbl(Label41.Text.Trim)) + Val(CDbl(Label40.Text.Trim)) Then
+            If CDec(Label43.Text.Trim) = CDec(Label42.Text.Trim) + CDec(Label41.Text.Trim) + CDec(Label40.Text.Trim) Then
                 Label49.Visible = True
                 Label48.Visible = False
             Else
