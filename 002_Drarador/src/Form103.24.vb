@@ -7,7 +7,7 @@ Partial Public Class Form103
     Friend WithEvents ToolStripButton1 As ToolStripButton
     Friend WithEvents Column8 As DataGridViewTextBoxColumn
 
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Dim ttr As Integer
     Dim dfd103 As Integer
     Dim dec_per As Integer
