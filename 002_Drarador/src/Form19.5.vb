@@ -12,7 +12,7 @@ Partial Public Class Form19
     ''' <summary>
     ''' Index of the last row found by the search. Button5 resumes after it.
     ''' </summary>
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Public Sub coloring_rows_DataGridView(ByVal dgv As DataGridView)
         Try
             Dim cc As Integer
