@@ -9,7 +9,7 @@ Partial Public Class Form251
     Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Public i_name As String
     Public i_kode As String
 
