@@ -4,7 +4,7 @@ Partial Public Class Form263
     Inherits System.Windows.Forms.Form
 
     Dim Pvat As String
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
 
     Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
         Try
