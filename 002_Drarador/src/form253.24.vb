@@ -8,7 +8,7 @@ Partial Public Class form253
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
     Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Public i_name, i_kode As String
     Private Sub ToolStripMenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem20.Click
         Try
