@@ -183,7 +183,7 @@ Public Class Form141
     ''' <summary>
     ''' Row index of the last search hit. Button2 starts its next search after this row.
     ''' </summary>
-    Dim mtgg As Integer
+    Dim mtgg As Integer = -1
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Me.Close()
