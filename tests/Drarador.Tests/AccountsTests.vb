@@ -306,7 +306,7 @@ Public Class AccountsTests
     End Sub
 
     ' One row of the table with the given "column=value"s, the other columns empty.
-    Private Shared Sub AddRow(table As String, ParamArray values() As String)
+    Friend Shared Sub AddRow(table As String, ParamArray values() As String)
         Dim ds As New DataSet
         Call New SqlDataAdapter("select * from " & table & " where 1 = 0", CSUD).Fill(ds)
         Dim cols = ds.Tables(0).Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName <> "serial").Select(Function(c) c.ColumnName).ToList()

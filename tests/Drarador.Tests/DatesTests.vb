@@ -125,6 +125,42 @@ Public Class DatesTests
         End Using
     End Sub
 
+    ' Account reports > ledger (Form16) of a user who sees only his own entries (ucda 1, uc159 0), two sub-accounts
+    ' chosen: another user's entry on the second sub-account is left out (the user filter held for the first only).
+    <Fact>
+    Public Sub ALedgerOfOwnEntriesLeavesOutAnotherUsersEntryOnTheSecondSubAccount()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim was = {ucda, uc159}
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                Dim customer = AddAccount(f, "زبون ب28", "2851")
+                Dim table = Modify_table(Modify_table(Modify_table(customer)))
+                AccountsTests.AddRow(table, "dedate=" & Format(Today, "yyyy/MM/dd"), "debt=410", "credit=0", "acunt1=فرع1ب28", "acunt16=" & user_name)
+                AccountsTests.AddRow(table, "dedate=" & Format(Today, "yyyy/MM/dd"), "debt=420", "credit=0", "acunt1=فرع2ب28", "acunt16=غيره ب28")
+                AccountsTests.AddRow(table, "dedate=" & Format(Today, "yyyy/MM/dd"), "debt=430", "credit=0", "acunt1=فرع2ب28", "acunt16=" & user_name)
+                ucda = "1" : uc159 = "0"
+                Dim ledger = CType(Open("Form16", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0702")), Form16)
+                ledger.TextBox1.Text = customer
+                ledger.ComboBox2.Text = "فرع1ب28"
+                ledger.ComboBox3.Text = "فرع2ب28"
+                ledger.RadioButton3.Checked = True
+                ledger.DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                ledger.DateTimePicker2.Value = Today
+                ledger.ToolStripButton1.PerformClick()
+                Application.DoEvents()
+                Assert.True(Lists(ledger, 410) And Lists(ledger, 430), "the user's entries are not listed: " & String.Join(" // ", boxes.Texts))
+                Assert.False(Lists(ledger, 420), "another user's entry is listed")
+            Finally
+                ucda = was(0) : uc159 = was(1)
+                ProgramFixture.CloseOpened(before)
+                Using options As New Form72
+                    options.Lod_vale1(user_name)
+                End Using
+            End Try
+        End Using
+    End Sub
+
     ' File options (Form10) on a day-first culture, its quarter settings empty: the quarters take their default dates
     ' and the load goes on to the fields after them (the first quarter's count, 15 as for the other quarters).
     <Fact>
