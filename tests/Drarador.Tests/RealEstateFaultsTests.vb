@@ -162,6 +162,35 @@ Public Class RealEstateFaultsTests
         Assert.Equal(12000D, CDec(due))
     End Sub
 
+    ' A contract of the apartment begun today in two payments, the second due today with 150 of electricity and none in
+    ' the first, shows the 150 in the apartment's statement (Form160 tested the first payment's electricity).
+    <Fact>
+    Public Sub TheSecondPaymentsElectricityShowsInTheApartmentStatement()
+        Dim f = program.MainForm()
+        Dim day = Format(Today, "yyyy/MM/dd")
+        WithContracts(Sub(boxes)
+                          Try
+                              AccountsTests.AddRow("qq2", "taa02=RfCity", "taa12=2")
+                              AccountsTests.AddRow("qq2", "taa02=RfCity", "taa03=RfDistrict", "taa12=3")
+                              AccountsTests.AddRow("qq2", "taa02=RfCity", "taa03=RfDistrict", "taa04=RfStreet", "taa12=4")
+                              AccountsTests.AddRow("qq2", "taa02=RfCity", "taa03=RfDistrict", "taa04=RfStreet", "taa05=RfBuilding", "taa12=5")
+                              AccountsTests.AddRow("qq1", "taa03=RfCity", "taa04=RfDistrict", "taa138=RfStreet", "taa139=RfBuilding", "taa192=RfFlat")
+                              AccountsTests.AddRow("drarador012", "taa01=1", "taa28=رأس", "taa97=RfCity", "taa98=RfDistrict", "taa99=RfStreet", "taa100=RfBuilding",
+                                     "taa42=RfFlat", "taa29=" & day, "taa19=1000", "taa34=" & day, "taa21=500", "taa67=150")
+                              Dim s = CType(Opened("Form160", Sub() ProgramFixture.ClickMenu(f, "ButtonItem50")), Form160)
+                              s.ComboBox1.SelectedItem = "RfCity" : s.ComboBox2.SelectedItem = "RfDistrict" : s.ComboBox3.SelectedItem = "RfStreet"
+                              s.ComboBox4.SelectedItem = "RfBuilding" : s.ComboBox5.SelectedItem = "RfFlat"
+                              s.DateTimePicker1.Value = Today.AddDays(-1) : s.DateTimePicker2.Value = Today.AddDays(1)
+                              s.ToolStripButton1.PerformClick()
+                              Dim debits = s.DataGridView2.Rows.Cast(Of DataGridViewRow)().Where(Function(x) Not x.IsNewRow).Select(Function(x) Val(x.Cells(1).Value)).ToList()
+                              Assert.Equal({1000.0, 500.0, 150.0}, debits.OrderByDescending(Function(x) x).ToArray())
+                          Finally
+                              Rows("delete from qq2 where taa02 = 'RfCity'")
+                              Rows("delete from qq1 where taa03 = 'RfCity'")
+                          End Try
+                      End Sub)
+    End Sub
+
     ' A rent contract double-clicked in the tenants' dues (Form161) opens in the rent contract screen Form144 on its
     ' number (it opened the lease screen Form110, blank with "not found").
     <Fact>
