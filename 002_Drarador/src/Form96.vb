@@ -157,17 +157,23 @@ Partial Public Class Form96
                 ' The upper bound is Length - 1, so the array holds exactly as many bytes as the
                 ' file.
                 Dim Data As Byte() = New Byte((fs.Length - 1)) {}
-                fs.Read(Data, 0, Data.Length)
-                fs.Close()
+                Try
+                    fs.Read(Data, 0, Data.Length)
+                Finally
+                    fs.Close()
+                End Try
                 Dim image As New SqlParameter("@photo", SqlDbType.VarBinary, Data.Length, ParameterDirection.Input, False, Nothing, 0, Nothing, DataRowVersion.Current, Data)
                 command.Parameters.Add(image)
             Case Else
-                command = New SqlCommand("INSERT INTO hamzaph (photo) VALUES (@photo)", connection)
+                command.Parameters.Add("@photo", SqlDbType.VarBinary).Value = DBNull.Value
         End Select
 
         connection.Open()
-        command.ExecuteNonQuery()
-        connection.Close()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            connection.Close()
+        End Try
     End Sub
     Public Sub update_record(ByVal table_name As String, ByVal t1 As String)
         oCmd = New SqlClient.SqlCommand
@@ -195,9 +201,13 @@ Partial Public Class Form96
         Dim connection11 As SqlClient.SqlConnection = New SqlClient.SqlConnection(CSUD)
         connection11.Open()
         Dim data_adapterS1 As SqlClient.SqlDataAdapter
-        data_adapterS1 = New SqlClient.SqlDataAdapter(strSQL11, CSUD)
+        data_adapterS1 = New SqlClient.SqlDataAdapter(strSQL11, connection11)
         dsS1 = New DataSet
-        data_adapterS1.Fill(dsS1)
+        Try
+            data_adapterS1.Fill(dsS1)
+        Finally
+            connection11.Close()
+        End Try
         Dim k241 As Integer
         k241 = dsS1.Tables(0).Rows.Count - 1
         Dim b311 As Integer
