@@ -12,6 +12,7 @@ Partial Public Class Form212
             If ugs = "0" Then
                 MsgBox("عذراً أنت لا تملك صلاحية الدخول إلى إدارة المستخدمين", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                 Me.Close()
+                Exit Sub
             End If
 
             ' The visit is logged with the date in yyyy/MM/dd form and the time twice, once in
