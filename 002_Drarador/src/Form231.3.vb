@@ -29,6 +29,7 @@ Partial Public Class Form231
         If umats = "0" Then
             MsgBox("أنت لا تملك صلاحية الدخول إلى دليل المواد", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
             Me.Close()
+            Exit Sub
         End If
         Process1_Exited(sender, e)
     End Sub
