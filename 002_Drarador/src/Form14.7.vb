@@ -330,10 +330,6 @@ Partial Public Class Form14
             End If
 
 
-            ' Called before TextBox3 is rebound below, so it receives whatever text TextBox3 holds
-            ' at this point.
-            new_balance(TextBox3.Text)
-
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
             TextBox2.DataBindings.Clear()
@@ -345,6 +341,7 @@ Partial Public Class Form14
             TextBox2.DataBindings.Add("text", data_table, "bnote")
             ComboBox19.DataBindings.Add("text", data_table, "bon1")
             TextBox3.DataBindings.Add("text", data_table, "gacount")
+            new_balance(TextBox3.Text)
             Label18.DataBindings.Add("text", data_table, "bal1".ToString.Trim)
             Label17.DataBindings.Add("text", data_table, "bal2".ToString.Trim)
             old_name = TextBox3.Text
@@ -592,8 +589,6 @@ Partial Public Class Form14
                 End If
 
 
-                new_balance(TextBox3.Text)
-
                 Label17.DataBindings.Clear()
                 Label18.DataBindings.Clear()
                 TextBox2.DataBindings.Clear()
@@ -605,6 +600,7 @@ Partial Public Class Form14
                 TextBox2.DataBindings.Add("text", data_table, "bnote")
                 ComboBox19.DataBindings.Add("text", data_table, "bon1")
                 TextBox3.DataBindings.Add("text", data_table, "gacount")
+                new_balance(TextBox3.Text)
                 Label18.DataBindings.Add("text", data_table, "bal1".ToString.Trim)
                 Label17.DataBindings.Add("text", data_table, "bal2".ToString.Trim)
                 old_name = TextBox3.Text
