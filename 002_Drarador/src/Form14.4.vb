@@ -344,8 +344,6 @@ Partial Public Class Form14
                 Exit Sub
             End If
 
-            new_balance(TextBox3.Text)
-
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
             TextBox2.DataBindings.Clear()
@@ -357,6 +355,7 @@ Partial Public Class Form14
             TextBox2.DataBindings.Add("text", data_table3, "bnote")
             ComboBox19.DataBindings.Add("text", data_table3, "bon1")
             TextBox3.DataBindings.Add("text", data_table3, "gacount")
+            new_balance(TextBox3.Text)
             Label18.DataBindings.Add("text", data_table3, "bal1".ToString.Trim)
             Label17.DataBindings.Add("text", data_table3, "bal2".ToString.Trim)
             old_name = TextBox3.Text
