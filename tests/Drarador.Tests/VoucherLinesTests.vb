@@ -37,6 +37,42 @@ Public Class VoucherLinesTests
                     End Sub)
     End Sub
 
+    ' Vouchers > balance voucher (Form14): two saved vouchers of one line each (70 debit, then 40 debit); the second
+    ' shows the same closing balance when it is reached with the next-voucher label and when its number is typed.
+    <Fact>
+    Public Sub ABalanceVoucherShowsTheSameBalanceByItsNumberAsByTheNextLabel()
+        Dim f = Company()
+        Dim b = CStr(Rows("select * from treetable where anumber = '2425'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form14", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0306")), Form14)
+                        Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        Dim onLeave = GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        Dim first = v.TextBox1.Text
+                        For Each amount In {"70", "40"}
+                            v.DataGrid1.Focus()
+                            Application.DoEvents()
+                            Edit(v.DataGrid1, 0, 0, amount)
+                            Edit(v.DataGrid1, 0, 2, b)
+                            Edit(v.DataGrid1, 0, 4, Format(Today, "yyyy/MM/dd"))
+                            v.DataGrid1.CurrentCell = New DataGridCell(0, 3)
+                            Application.DoEvents()
+                            onClick.Invoke(v.Label20, {EventArgs.Empty})
+                            v.Button8.PerformClick()
+                            Application.DoEvents()
+                        Next
+                        v.TextBox1.Text = first
+                        onLeave.Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        onClick.Invoke(v.Label14, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Dim byLabel = v.TextBox1.Text & ": " & v.Label11.Text & " / " & v.Label12.Text
+                        v.TextBox1.Text = CStr(Val(first) + 1)
+                        onLeave.Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Assert.Equal(byLabel, v.TextBox1.Text & ": " & v.Label11.Text & " / " & v.Label12.Text)
+                    End Sub)
+    End Sub
+
     ' Vouchers > journal voucher (Form101): two lines typed in the grid (100 received on one account, 100 paid on
     ' another, both in the base currency at 1) are saved as the voucher's lines.
     <Fact>
