@@ -86,7 +86,7 @@ Partial Public Class Form14
 
                 Dim data_row2 As DataRow
 
-                For j = 0 To ds_count
+                For j = 0 To Math.Min(ds_count, 0)
 
 
                     data_row2 = data_set.Tables("treetable").Rows(j)
@@ -99,6 +99,9 @@ Partial Public Class Form14
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
+            Do While ListBox9.Items.Count < 2 * i + 2
+                ListBox9.Items.Add(0)
+            Loop
         Next
         ProgressBar1.Value = 60
         For i = 0 To lin
@@ -111,6 +114,8 @@ Partial Public Class Form14
             Dim d, c, f As Decimal
             Dim count As Integer
             Try
+                If DataGrid1.Item(i, 0).ToString = "" Then DataGrid1.Item(i, 0) = 0
+                If DataGrid1.Item(i, 1).ToString = "" Then DataGrid1.Item(i, 1) = 0
                 Dim data_adapter As New SqlDataAdapter(strSQL, Module1.CSUD)
                 data_adapter.TableMappings.Add("Table", "treetable")
                 data_set = New DataSet
@@ -179,8 +184,10 @@ Partial Public Class Form14
                 End If
 
 
-            Catch
-
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
 
         Next
