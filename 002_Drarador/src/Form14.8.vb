@@ -110,8 +110,8 @@ Partial Public Class Form14
 
         ' Lines, totals and edit state are loaded only when urank is at least the voucher's brank,
         ' read from the first row through the binding just added. Otherwise the grid, lists and
-        ' totals keep what the previous load showed, and Label78 and DomainUpDown1 stay bound to
-        ' the new table.
+        ' totals are emptied and the edit controls disabled (clear_voucher), and Label78 and
+        ' DomainUpDown1 stay bound to the new table.
         If urank >= DomainUpDown1.Text Then
 
 
@@ -243,6 +243,8 @@ Partial Public Class Form14
             TextBox3.DataBindings.Clear()
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
+        Else
+            clear_voucher()
         End If
         Cursor = Cursors.Default
     End Sub
@@ -458,6 +460,8 @@ Partial Public Class Form14
             TextBox3.DataBindings.Clear()
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
+        Else
+            clear_voucher()
         End If
         Cursor = Cursors.Default
     End Sub
@@ -661,6 +665,8 @@ Partial Public Class Form14
             TextBox3.DataBindings.Clear()
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
+        Else
+            clear_voucher()
         End If
         Cursor = Cursors.Default
 
