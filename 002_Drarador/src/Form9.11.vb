@@ -631,6 +631,7 @@ Partial Public Class Form9
             g = rscoll.Tables(0).Rows.Count - 1
             ListBox7.Items.Clear()
             ListBox8.Items.Clear()
+            If g < 0 Then Exit Sub
             Dim f2, s2 As String
             For k = 0 To g
                 data_row = rscoll.Tables(0).Rows(k)
