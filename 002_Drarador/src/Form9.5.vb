@@ -552,8 +552,8 @@ Partial Public Class Form9
             MenuItem8.Enabled = False
         End If
 
-        ' Lines are shown only when urank is at least the voucher's brank. Otherwise only the
-        ' name, rank and permission states change.
+        ' Lines are shown only when urank is at least the voucher's brank. Otherwise the lines
+        ' and totals are emptied and the edit, delete and print controls disabled.
         If urank >= DomainUpDown1.Text Then
             DisplayResults()
             DataGrid1.DataSource = data_set.Tables(0)
@@ -675,6 +675,19 @@ Partial Public Class Form9
                     MenuItem7.Enabled = False
                 End If
             End If
+        Else
+            DataGrid1.DataSource = data_set.Tables(0).Clone()
+            ListBox4.Items.Clear()
+            ListBox5.Items.Clear()
+            lin = -1
+            Label9.Text = "00.00" : Label10.Text = "00.00" : Label11.Text = "00.00" : Label12.Text = "00.00"
+            Label24.Enabled = False
+            MenuItem2.Enabled = False
+            Label25.Enabled = False
+            MenuItem4.Enabled = False
+            Label48.Enabled = False
+            MenuItem8.Enabled = False
+            Me.Cursor = Cursors.Default
         End If
     End Sub
 
