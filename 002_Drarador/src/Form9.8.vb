@@ -257,7 +257,7 @@ Partial Public Class Form9
                                 Label71.Text = x1
                                 Label70.Text = Math.Abs(balance)
                                 Label69.Text = Math.Abs(y1)
-                                Label68.Text = Math.Abs(y1 + x1)
+                                Label68.Text = Math.Abs(y1) - x1
                                 GroupBox10.Visible = True
                                 GroupBox10.BringToFront()
                                 ProgressBar1.Value = 90
@@ -327,7 +327,7 @@ Partial Public Class Form9
                             Label71.Text = gdep
                             Label70.Text = Math.Abs(balance)
                             Label69.Text = Math.Abs(y1)
-                            Label68.Text = Math.Abs(y1 + gdep)
+                            Label68.Text = Math.Abs(y1) - gdep
                             GroupBox10.Visible = True
                             GroupBox10.BringToFront()
                             ProgressBar1.Value = 90
