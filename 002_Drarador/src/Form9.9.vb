@@ -264,7 +264,7 @@ Partial Public Class Form9
                     re1 = debt1 - credit1
 
                     re3 = ListBox9.Items(2 * i)
-                    If re3 = 0 Then Exit For
+                    If re3 = 0 Then Continue For
                     ProgressBar1.Value = 75
                     Label63.Text = "تجاهل وتعديل"
                     If ListBox9.Items(2 * i + 1) = 1 Then
@@ -319,7 +319,7 @@ Partial Public Class Form9
                             Label71.Text = re3
                             Label70.Text = Math.Abs(re1)
                             Label69.Text = Math.Abs(re11)
-                            Label68.Text = Math.Abs(re11 + re3)
+                            Label68.Text = Math.Abs(re11) - re3
 
                             GroupBox10.Visible = True
 
@@ -393,7 +393,7 @@ Partial Public Class Form9
                             Label71.Text = gdep
                             Label70.Text = Math.Abs(balance)
                             Label69.Text = Math.Abs(re11)
-                            Label68.Text = Math.Abs(re11 + gdep)
+                            Label68.Text = Math.Abs(re11) - gdep
 
                             GroupBox10.Visible = True
 
