@@ -166,7 +166,7 @@ Partial Public Class Form90
 
                     amount4 = gak1 - cur1
                     gak2 = ListBox8.Items(2 * i)
-                    If gak2 = 0 Then Exit For
+                    If gak2 = 0 Then Continue For
                     ProgressBar1.Value = 75
                     Label63.Text = "تجاهل وتعديل"
                     If ListBox8.Items(2 * i + 1) = 1 Then
@@ -192,7 +192,7 @@ Partial Public Class Form90
                             Label71.Text = gak2
                             Label70.Text = Abs(amount4)
                             Label69.Text = Abs(ori1)
-                            Label68.Text = Abs(ori1 + gak2)
+                            Label68.Text = Abs(ori1) - gak2
                             GroupBox10.Visible = True
                             GroupBox10.BringToFront()
                             ProgressBar1.Value = 90
@@ -228,7 +228,7 @@ Partial Public Class Form90
                         Label71.Text = gdep
                         Label70.Text = Abs(balance)
                         Label69.Text = Abs(ori1)
-                        Label68.Text = Abs(ori1 + gdep)
+                        Label68.Text = Abs(ori1) - gdep
                         GroupBox10.Visible = True
                         GroupBox10.BringToFront()
                         ProgressBar1.Value = 90
