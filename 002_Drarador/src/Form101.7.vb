@@ -169,7 +169,7 @@ Partial Public Class Form101
                         Label71.Text = k1
                         Label70.Text = Abs(a)
                         Label69.Text = Abs(f5)
-                        Label68.Text = Abs(f5 + k1)
+                        Label68.Text = Abs(f5) - k1
                         GroupBox10.Visible = True
                         ProgressBar1.Value = 90
                         ProgressBar1.Visible = False
@@ -221,7 +221,7 @@ Partial Public Class Form101
                         Label71.Text = gdep
                         Label70.Text = Abs(balance)
                         Label69.Text = Abs(f5)
-                        Label68.Text = Abs(f5 + gdep)
+                        Label68.Text = Abs(f5) - gdep
                         GroupBox10.Visible = True
                         ProgressBar1.Value = 90
                         ProgressBar1.Visible = False
