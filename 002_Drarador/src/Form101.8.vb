@@ -225,7 +225,7 @@ Partial Public Class Form101
                             Label71.Text = CStr(s6)
                             Label70.Text = CStr(Math.Abs(c1))
                             Label69.Text = CStr(Math.Abs(dalla))
-                            Label68.Text = CStr(Math.Abs(dalla + s6))
+                            Label68.Text = CStr(Math.Abs(dalla) - s6)
                             GroupBox10.Visible = True
                             ProgressBar1.Value = 90
                             ProgressBar1.Visible = False
@@ -279,7 +279,7 @@ Lisa:
                             Label71.Text = gdep
                             Label70.Text = Math.Abs(balance)
                             Label69.Text = Math.Abs(dalla)
-                            Label68.Text = Math.Abs(dalla + gdep)
+                            Label68.Text = Math.Abs(dalla) - gdep
                             GroupBox10.Visible = True
                             ProgressBar1.Value = 90
                             ProgressBar1.Visible = False
