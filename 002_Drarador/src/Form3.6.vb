@@ -202,10 +202,10 @@ Partial Public Class Form3
                     catetotal = credeb - depo
 
                     ' Row i's limit and check type sit at ListBox7 positions 2*i and 2*i+1. This
-                    ' holds only while every account has exactly one treetable row. Exit For on a
-                    ' zero limit ends the whole loop, so rows after it are not checked either.
+                    ' holds only while every account has exactly one treetable row. A zero limit
+                    ' skips only its own row; the rows after it are still checked.
                     cathre = ListBox7.Items(2 * i)
-                    If cathre = 0 Then Exit For
+                    If cathre = 0 Then Continue For
 
 
                     Label61.Text = "تجاهل وإضافة"
@@ -253,7 +253,7 @@ Partial Public Class Form3
                             Label71.Text = cathre
                             Label70.Text = Math.Abs(catetotal)
                             Label69.Text = Math.Abs(catenewtot)
-                            Label68.Text = Math.Abs(catenewtot + cathre)
+                            Label68.Text = Math.Abs(catenewtot) - cathre
                             ProgressBar1.Value = 90
                             GroupBox10.Visible = True
                             Button1.Select()
