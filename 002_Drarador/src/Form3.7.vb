@@ -245,9 +245,9 @@ Partial Public Class Form3
                             ' e.g. debt 1500 and credit 700 give 800.
                             bala = debt_debit - debt_credit
                             dec = ListBox7.Items(2 * i)
-                            ' A zero budget ends the whole loop, so lines after it are not
-                            ' checked.
-                            If dec = 0 Then Exit For
+                            ' A zero budget skips only this line; the lines after it are
+                            ' still checked.
+                            If dec = 0 Then Continue For
                             ProgressBar1.Value = 70
                             Label61.Text = "تجاهل وتعديل"
                             Dim balaad As Decimal
@@ -285,14 +285,14 @@ Partial Public Class Form3
                                     balance = bala + balaad
                                 End If
                                 ' Type 2 compares the size of the balance: bala -700 minus 400
-                                ' gives -1100, |-1100| exceeds 1000, and Label68 shows |-1100 +
-                                ' 1000| = 100.
+                                ' gives -1100, |-1100| exceeds 1000, and Label68 shows |-1100| -
+                                ' 1000 = 100.
                                 If Math.Abs(balance) > dec Then
                                     Label62.Text = " حساب " & DataGrid1(i, 2).ToString & "  قد تجاوز اعتماده المخصص"
                                     Label71.Text = dec
                                     Label70.Text = Math.Abs(bala)
                                     Label69.Text = Math.Abs(balance)
-                                    Label68.Text = Math.Abs(balance + dec)
+                                    Label68.Text = Math.Abs(balance) - dec
                                     ProgressBar1.Value = 90
                                     GroupBox10.Visible = True
                                     Button1.Select()
