@@ -324,7 +324,7 @@ Partial Public Class Form6
                             Label71.Text = test3
                             Label70.Text = Math.Abs(ransed)
                             Label69.Text = Math.Abs(test2)
-                            Label68.Text = Math.Abs(test2 + test3)
+                            Label68.Text = Math.Abs(test2) - test3
                             GroupBox10.Visible = True
                             GroupBox10.BringToFront()
                         Else
@@ -370,7 +370,7 @@ fin4:
                         Label71.Text = gdep
                         Label70.Text = Math.Abs(balance)
                         Label69.Text = Math.Abs(test2)
-                        Label68.Text = Math.Abs(test2 + gdep)
+                        Label68.Text = Math.Abs(test2) - gdep
                         GroupBox10.Visible = True
                         GroupBox10.BringToFront()
                     Else
