@@ -166,7 +166,7 @@ Partial Public Class Form6
                             Label71.Text = balance
                             Label70.Text = Math.Abs(bal)
                             Label69.Text = Math.Abs(amount2)
-                            Label68.Text = Math.Abs(amount2 + balance)
+                            Label68.Text = Math.Abs(amount2) - balance
                             GroupBox10.Visible = True
                             GroupBox10.BringToFront()
                             ProgressBar1.Value = 90
