@@ -73,6 +73,44 @@ Public Class VoucherLinesTests
                     End Sub)
     End Sub
 
+    ' Vouchers > balance voucher (Form14): Next from a saved voucher to the following one, whose rank (brank 2) is
+    ' above the user's (1), leaves none of the first voucher's lines in the grid and Edit disabled.
+    <Fact>
+    Public Sub ABalanceVoucherAboveTheUsersRankShowsNoLinesOfThePreviousOne()
+        Dim f = Company()
+        Dim a = CStr(Rows("select * from treetable where anumber = '2424'").Single()("acom"))
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form14", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0306")), Form14)
+                        Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        Dim first = v.TextBox1.Text
+                        For Each note In {"R1", "R2"}
+                            v.DataGrid1.Focus()
+                            Application.DoEvents()
+                            Edit(v.DataGrid1, 0, 0, "25")
+                            Edit(v.DataGrid1, 0, 2, a)
+                            Edit(v.DataGrid1, 0, 3, note)
+                            Edit(v.DataGrid1, 0, 4, Format(Today, "yyyy/MM/dd"))
+                            v.DataGrid1.CurrentCell = New DataGridCell(0, 1)
+                            Application.DoEvents()
+                            onClick.Invoke(v.Label20, {EventArgs.Empty})
+                            v.Button8.PerformClick()
+                            Application.DoEvents()
+                        Next
+                        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update bond6 set brank = '2' where declaration = 'R2'", cn)
+                            cn.Open()
+                            cmd.ExecuteNonQuery()
+                        End Using
+                        v.TextBox1.Text = first
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        onClick.Invoke(v.Label14, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Assert.True(TypeOf v.DataGrid1.DataSource Is DataTable AndAlso CType(v.DataGrid1.DataSource, DataTable).Rows.Count = 0 AndAlso
+                                    Not v.Label25.Enabled, v.TextBox1.Text & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Vouchers > journal voucher (Form101): two lines typed in the grid (100 received on one account, 100 paid on
     ' another, both in the base currency at 1) are saved as the voucher's lines.
     <Fact>
