@@ -242,9 +242,7 @@ Public Class Form127
     Public Sub sms_send()
         Try
             Dim browser1 As WebBrowser = New WebBrowser()
-            AddHandler browser1.DocumentCompleted, Sub(s As Object, a As WebBrowserDocumentCompletedEventArgs) CType(s, WebBrowser).Dispose()
-            Dim browser2 As WebBrowser = New WebBrowser()
-            browser2.Dispose()
+            Release_when_done(browser1)
             Dim Hijrisdate1 As String
             Hijrisdate1 = Format(Now(), "yyyy/MM/dd")
             Dim m1, m2 As String

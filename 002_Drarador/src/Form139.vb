@@ -196,7 +196,7 @@ Public Class Form139
     Public Sub arsal_sms(ByVal t1 As String, ByVal t2 As String)
         Try
             Dim brwse As New WebBrowser
-            AddHandler brwse.DocumentCompleted, Sub(s As Object, a As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf brwse.Dispose))
+            Release_when_done(brwse)
             strtd = Format(DateTimePicker7.Value, "yyyy/MM/dd")
             m400 = DateTimePicker7.Value.Minute
             h400 = DateTimePicker7.Value.Hour

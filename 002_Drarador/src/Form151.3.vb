@@ -272,9 +272,6 @@ Partial Public Class Form151
 
     End Sub
 
-    Private Sub Release_when_done(ByVal wb As WebBrowser)
-        AddHandler wb.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) wb.BeginInvoke(New MethodInvoker(AddressOf wb.Dispose))
-    End Sub
 #End Region
 
 End Class

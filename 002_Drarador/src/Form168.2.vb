@@ -34,7 +34,7 @@ Partial Public Class Form168
             ' WebBrowser.Navigate returns before the request completes, so the rows below are
             ' written whether or not the SMS was accepted.
             Dim ie As New WebBrowser
-            dispose_when_done(ie)
+            Release_when_done(ie)
             ie.Navigate(UrlBase77)
             txt_sms_l1 = TextBox16.Text.Trim.Length
             ' Parts are counted at 70 characters each: 140 characters give 2, and 141 give
@@ -81,7 +81,7 @@ Partial Public Class Form168
                 hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                 Dim UrlBase771 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
                 Dim ie2 As New WebBrowser
-                dispose_when_done(ie2)
+                Release_when_done(ie2)
                 ie2.Navigate(UrlBase771)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -117,7 +117,7 @@ Partial Public Class Form168
                     hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                     Dim UrlBase772 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
                     Dim ie7 As New WebBrowser
-                    dispose_when_done(ie7)
+                    Release_when_done(ie7)
                     ie7.Navigate(UrlBase772)
                     txt_sms_l1 = TextBox16.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -170,7 +170,7 @@ Partial Public Class Form168
             hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
             Dim UrlBase77 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
             Dim ie As New WebBrowser
-            dispose_when_done(ie)
+            Release_when_done(ie)
             ie.Navigate(UrlBase77)
             txt_sms_l1 = TextBox16.Text.Trim.Length
             txt_sms_l1 = txt_sms_l1 / 70
@@ -205,7 +205,7 @@ Partial Public Class Form168
                 hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                 Dim UrlBase771 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
                 Dim ie2 As New WebBrowser
-                dispose_when_done(ie2)
+                Release_when_done(ie2)
                 ie2.Navigate(UrlBase771)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -237,7 +237,7 @@ Partial Public Class Form168
                     hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
                     Dim UrlBase772 As String = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3" & "&sender=" & PWD1 & "&mobile=" & telm & "&message=" & hexMessage
                     Dim ie7 As New WebBrowser
-                    dispose_when_done(ie7)
+                    Release_when_done(ie7)
                     ie7.Navigate(UrlBase772)
                     txt_sms_l1 = TextBox16.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70

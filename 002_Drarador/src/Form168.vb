@@ -207,7 +207,7 @@ Partial Public Class Form168
             ' Navigate returns without waiting for the gateway's reply, and no reply is read. The
             ' log rows below are written whatever the outcome of the send.
             Dim webControl1 As New WebBrowser
-            dispose_when_done(webControl1)
+            Release_when_done(webControl1)
             webControl1.Navigate(url)
             txt_sms_l1 = TextBox16.Text.Trim.Length
             ' Counts 70 characters per unit, rounded up, provided txt_sms_l1 keeps the fraction.
@@ -238,7 +238,7 @@ Partial Public Class Form168
                 urll = bas244 & rbnumshow
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
                 Dim webControl1l As New WebBrowser
-                dispose_when_done(webControl1l)
+                Release_when_done(webControl1l)
                 webControl1l.Navigate(url)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -262,7 +262,7 @@ Partial Public Class Form168
                 urll = bas734 & bas735
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
                 Dim webControl4 As New WebBrowser
-                dispose_when_done(webControl4)
+                Release_when_done(webControl4)
                 webControl4.Navigate(url)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -295,7 +295,7 @@ Partial Public Class Form168
                 sms = Conv_Uni_hex(TextBox16.Text.Trim)
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
                 Dim webControl2 As New WebBrowser
-                dispose_when_done(webControl2)
+                Release_when_done(webControl2)
                 webControl2.Navigate(url)
                 txt_sms_l1 = TextBox16.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -328,7 +328,7 @@ Partial Public Class Form168
                     sms = Conv_Uni_hex(TextBox16.Text.Trim)
                     url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
                     Dim webControl5 As New WebBrowser
-                    dispose_when_done(webControl5)
+                    Release_when_done(webControl5)
                     webControl5.Navigate(url)
                     txt_sms_l1 = TextBox16.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -352,9 +352,5 @@ Partial Public Class Form168
         Catch ex As Exception
 
         End Try
-    End Sub
-
-    Private Sub dispose_when_done(ByVal b As WebBrowser)
-        AddHandler b.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf b.Dispose))
     End Sub
 End Class

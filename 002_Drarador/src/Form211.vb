@@ -681,7 +681,7 @@ Public Class Form211
                             & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                             & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
             Dim WebBrowser1 As New WebBrowser
-            dispose_when_done(WebBrowser1)
+            Release_when_done(WebBrowser1)
             WebBrowser1.Navigate(strp5)
 
 
@@ -704,7 +704,7 @@ Public Class Form211
                                   & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                                   & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
                 Dim WebBrowser2 As New WebBrowser
-                dispose_when_done(WebBrowser2)
+                Release_when_done(WebBrowser2)
                 WebBrowser2.Navigate(strp5)
                 txt_sms_l1 = TextBox5.Text.Trim.Length
                 txt_sms_l1 = txt_sms_l1 / 70
@@ -745,7 +745,7 @@ Public Class Form211
                                 & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                                 & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
                 Dim WebBrowser3 As New WebBrowser
-                dispose_when_done(WebBrowser3)
+                Release_when_done(WebBrowser3)
                 WebBrowser3.Navigate(strp5)
 
 
@@ -771,7 +771,7 @@ Public Class Form211
                                     & "username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&" _
                                     & "language=3&sender=" & send_name & "&mobile=" & m_mobil_telp1 & "&message=" & strp4 & ""
                     Dim WebBrowser7 As New WebBrowser
-                    dispose_when_done(WebBrowser7)
+                    Release_when_done(WebBrowser7)
                     WebBrowser7.Navigate(strp5)
                     txt_sms_l1 = TextBox5.Text.Trim.Length
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -1575,8 +1575,5 @@ Public Class Form211
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4646")
         End Try
-    End Sub
-    Private Sub dispose_when_done(ByVal b As WebBrowser)
-        AddHandler b.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf b.Dispose))
     End Sub
 End Class

@@ -46,7 +46,7 @@ Partial Public Class Form213
                 ' Navigate only starts the request, and no response is read. A logged send means a
                 ' request was issued, not that it was delivered.
                 Dim WebBrowser1 As New WebBrowser
-                dispose_when_done(WebBrowser1)
+                Release_when_done(WebBrowser1)
                 WebBrowser1.Navigate(URL11)
                 txt_sms_l1 = (TextBox1.Text.Trim.Length)
                 ' Credits are counted in blocks of 70 characters of the trimmed text, including
@@ -69,7 +69,7 @@ Partial Public Class Form213
                     URL11 = "http://brazilboxtech.com/api/send.aspx?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&language=3&sender=" & send_name & "&mobile=" & fail_engneer_tel & "&message=" & tex9 & ""
 
                     Dim WebBrowser2 As New WebBrowser
-                    dispose_when_done(WebBrowser2)
+                    Release_when_done(WebBrowser2)
                     WebBrowser2.Navigate(URL11)
                     txt_sms_l1 = (TextBox1.Text.Trim.Length)
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -100,7 +100,7 @@ Partial Public Class Form213
                     URL11 = "http://brazilboxtech.com/api/send.aspx?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&language=3&sender=" & send_name & "&mobile=" & fail_engneer_tel & "&message=" & tex9 & ""
 
                     Dim WebBrowser5 As New WebBrowser
-                    dispose_when_done(WebBrowser5)
+                    Release_when_done(WebBrowser5)
                     WebBrowser5.Navigate(URL11)
                     txt_sms_l1 = (TextBox1.Text.Trim.Length)
                     txt_sms_l1 = txt_sms_l1 / 70
@@ -120,7 +120,7 @@ Partial Public Class Form213
                         URL11 = "http://brazilboxtech.com/api/send.aspx?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&language=3&sender=" & send_name & "&mobile=" & fail_engneer_tel & "&message=" & tex9 & ""
 
                         Dim WebBrowser3 As New WebBrowser
-                        dispose_when_done(WebBrowser3)
+                        Release_when_done(WebBrowser3)
                         WebBrowser3.Navigate(URL11)
                         txt_sms_l1 = (TextBox1.Text.Trim.Length)
                         txt_sms_l1 = txt_sms_l1 / 70
@@ -534,9 +534,5 @@ Partial Public Class Form213
         Finally
             oCmd.Connection.Close()
         End Try
-    End Sub
-
-    Private Sub dispose_when_done(ByVal b As WebBrowser)
-        AddHandler b.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) Me.BeginInvoke(New MethodInvoker(AddressOf b.Dispose))
     End Sub
 End Class

@@ -2281,4 +2281,12 @@ Module Module1
             items.Add(r(col))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Disposes a browser made to send one SMS once its page has loaded. It is disposed through its own
+    ''' BeginInvoke, after the event, so a form closed meanwhile does not matter.
+    ''' </summary>
+    Public Sub Release_when_done(ByVal wb As WebBrowser)
+        AddHandler wb.DocumentCompleted, Sub(s As Object, e As WebBrowserDocumentCompletedEventArgs) wb.BeginInvoke(New MethodInvoker(AddressOf wb.Dispose))
+    End Sub
 End Module
