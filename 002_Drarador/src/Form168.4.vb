@@ -171,6 +171,7 @@ Partial Public Class Form168
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2937")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -490,6 +491,7 @@ Partial Public Class Form168
                 Label15.Text = data_row3.Item("taa08")
                 Label16.Text = data_row3.Item("taa01")
                 Label18.Text = data_row3.Item("taa27")
+                Label44.Text = data_row3.Item("taa11")
                 Dim date4 As New DateTimePicker
                 date4.Value = Now
                 If Format(date4.Value, "yyyy/MM/dd") < data_row3.Item("taa27") Then
