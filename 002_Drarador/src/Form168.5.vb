@@ -134,7 +134,11 @@ Partial Public Class Form168
             ' Val turns non-numeric text into 0, which looks up request 0. "0042" becomes 42. The
             ' String result is converted to Integer for the call, so "12.7" is passed as 13.
             mys = Val(TextBox5.Text.Trim)
-            lode_contact(mys)
+            Try
+                lode_contact(mys)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4276")
+            End Try
         End If
 
     End Sub
