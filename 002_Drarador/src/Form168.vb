@@ -290,7 +290,8 @@ Partial Public Class Form168
                     urll = "966" & Val(TextBox2.Text.Trim)
                 ElseIf Label44.Text = "سوريا" Then
                     urll = "963" & TextBox2.Text.Trim
-
+                Else
+                    urll = TextBox2.Text.Trim
                 End If
                 sms = Conv_Uni_hex(TextBox16.Text.Trim)
                 url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
@@ -317,13 +318,14 @@ Partial Public Class Form168
                 ' A second message goes to the number in Label34 only when its text differs from
                 ' the first number. This keeps the same customer number from getting two identical
                 ' messages.
-                If TextBox2.Text.Trim <> Label34.Text Then
+                If TextBox2.Text.Trim <> Label34.Text AndAlso Label34.Text.Trim <> "" Then
                     If Label44.Text = "السعودية" Then
                         ' Val removes any leading zero here in both branches.
                         urll = "966" & Val(Label34.Text)
                     ElseIf Label44.Text = "سوريا" Then
                         urll = "963" & Val(Label34.Text)
-
+                    Else
+                        urll = Label34.Text.Trim
                     End If
                     sms = Conv_Uni_hex(TextBox16.Text.Trim)
                     url = "https://api-server14.com/api/send.aspx?apikey=YOUR_API_KEY&language=3&sender=" & send_name & "&mobile=" & urll & "&message=" & sms & ""
@@ -350,7 +352,7 @@ Partial Public Class Form168
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4205")
         End Try
     End Sub
 End Class
