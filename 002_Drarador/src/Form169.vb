@@ -370,9 +370,13 @@ Public Class Form169
 
                     data_row5 = data_set5.Tables(0).Rows(i)
 
-                    ' DateTimePicker.Value throws for dates outside its MinDate..MaxDate range. A
-                    ' DBNull hdate also throws, and the Catch below aborts the whole fill.
-                    dt.Value = data_row5.Item("hdate")
+                    ' DateTimePicker.Value throws for dates outside its MinDate..MaxDate range. An
+                    ' empty hdate starts from today instead.
+                    If IsDBNull(data_row5.Item("hdate")) OrElse CStr(data_row5.Item("hdate")) = "" Then
+                        dt.Value = Date.Today
+                    Else
+                        dt.Value = data_row5.Item("hdate")
+                    End If
 
                     ' Only rows whose taa40 is exactly "شهري" reach the Else branch. Daily, weekly
                     ' and any other value are skipped.
