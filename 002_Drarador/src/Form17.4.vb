@@ -96,7 +96,7 @@ Partial Public Class Form17
                                 End If
                             End If
 
-                            If ran7 = 0 Then
+                            If ran8 = 0 Then
                                 If seq = 8 Then
                                     Call insert_record2("tfirst", aname, 0, 0, 0, 0, 0, 0, 0, bal)
                                 End If
@@ -395,7 +395,7 @@ Partial Public Class Form17
                     Label9.Text = Math.Abs(tdebt)
 
                 End If
-                tbalance = tdebt + tcred + xx1
+                tbalance = tdebt + tcred
 
                 If tbalance > 0 Then
                     Label27.Text = Math.Abs(tbalance)
