@@ -91,8 +91,10 @@ Partial Public Class Form17
                 End If
             Next i
         Catch exp As Exception
-            ' After an error, processing still continues with whatever tfirst already holds.
+            ' After an error, tfirst is emptied and the run stops without writing a summary.
             MsgBox(exp.Message, MsgBoxStyle.Exclamation, "DorroRio - A2051")
+            delet_record("tfirst")
+            Exit Sub
         End Try
 
         Dim acomd7 As New DataSet()
@@ -284,7 +286,7 @@ Partial Public Class Form17
                 Label8.Text = Math.Abs(sumc)
                 Label9.Text = Math.Abs(sumd)
             End If
-            rratat_sum = sumd + sumc + xx1
+            rratat_sum = sumd + sumc
             If rratat_sum > 0 Then
                 Label27.Text = Math.Abs(rratat_sum)
                 Label21.Text = ""
