@@ -537,6 +537,8 @@ Partial Public Class Form17
                     ddeb1 = 0
                 End If
             Else
+                ccre1 = 0
+                ddeb1 = 0
                 Label8.Text = ""
                 Label9.Text = ""
             End If
@@ -565,6 +567,8 @@ Partial Public Class Form17
             Me.Cursor = Cursors.Default
         Catch MyError As Exception
             MsgBox(MyError.Message, MsgBoxStyle.Exclamation, "DorroRio - A1837")
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
     Sub tad()
