@@ -349,6 +349,9 @@ Partial Public Class Form17
                     cre_v = 0
                 Else
                     cre_v = data_row.Item("cre1")
+                    If cre_v <> 0 Then
+                        cre_v = Format(cre_v, count)
+                    End If
 
                 End If
 
@@ -356,8 +359,7 @@ Partial Public Class Form17
                     fff1 = 0
                 Else
                     fff1 = data_row.Item("deb1")
-                    ' Only debit amounts go through Format with count before they are summed.
-                    ' Credit amounts are added as stored.
+                    ' Debit and credit amounts both go through Format with count before they are summed.
                     If fff1 <> 0 Then
 
 
