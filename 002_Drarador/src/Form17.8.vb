@@ -166,12 +166,12 @@ Partial Public Class Form17
                     fff1 = 0
                 Else
 
+                    fff1 = data_row.Item("deb1")
                     If fff1 <> 0 Then
                         fff1 = Format(fff1, count)
                     Else
                         fff1 = 0
                     End If
-                    fff1 = data_row.Item("deb1")
                 End If
                 s2 = s2 + s1
                 s3 = s3 + fff1
