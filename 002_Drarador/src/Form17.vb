@@ -260,7 +260,7 @@ Partial Public Class Form17
 
         column_style = New DataGridTextBoxColumn
         column_style.MappingName = "deb1"
-        column_style.HeaderText = "الثاني "
+        column_style.HeaderText = "الأول "
         column_style.NullText = ""
         column_style.Width = 145
         dg_table_style.GridColumnStyles.Add(column_style)
