@@ -504,7 +504,7 @@ Public Class Form171
             ProgressBar1.Value = 100
             MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4208")
+            Throw
         End Try
     End Sub
     Public Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, _
@@ -540,6 +540,7 @@ Public Class Form171
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
+            Throw
         Finally
             ' close connection.
             oCmd.Connection.Close()
@@ -1030,6 +1031,9 @@ Public Class Form171
                 ' day00 is text and VB converts it for the subtraction, so day 15 gives 14. It is
                 ' then padded back to two digits.
                 day11 = day00 - 1
+                If Val(day11) > Date.DaysInMonth(yea11, ff) Then
+                    day11 = Date.DaysInMonth(yea11, ff)
+                End If
                 If day11 <= 9 Then
                     day11 = "0" & day11
                 Else
