@@ -178,6 +178,7 @@ Public Class Form173
                                 r_status = data_row5("taa28")
                                 t_status = data_row5("taa29")
                             Else
+                                data_row3 = data_set3.Tables(0).NewRow()
                                 t_number = ""
                                 t_date = ""
                                 r_status = ""
