@@ -140,8 +140,8 @@ Public Class Form174
             DataGridView1.Rows.Clear()
             dtp12.Value = DateTimePicker1.Value
             ' enddate must use the same "yyyy/MM/dd" pattern as todydate, because the loop stops
-            ' on string equality. DateTimePicker1 must not be later than DateTimePicker2, or no
-            ' day matches and the loop only ends at its 50000 bound.
+            ' on string comparison. If DateTimePicker1 is later than DateTimePicker2, only the
+            ' start date is shown.
             enddate = Format(DateTimePicker2.Value, "yyyy/MM/dd")
             For hh = 0 To 50000
                 DataGridView1.Rows.Add()
@@ -347,7 +347,7 @@ Public Class Form174
                 End If
 
                 ' The exit comes after the row is filled, so the end date is included.
-                If enddate = todydate Then
+                If todydate >= enddate Then
                     Exit For
                 End If
             Next
