@@ -492,16 +492,15 @@ Partial Public Class Form176
                 End If
                 If kk2 = "0" Then
                     data_row2 = data_set2.Tables(0).Rows(kk2)
-                    ' The suggestions show acom although the search is on trea13; TextBox20_Leave
-                    ' lists trea13 instead.
-                    ListBox2.Items.Add(data_row2("acom"))
+                    ' The suggestions show trea13, the searched column, as TextBox20_Leave does.
+                    ListBox2.Items.Add(data_row2("trea13"))
                     ListBox2.Visible = True
                     ListBox2.BringToFront()
                     Exit Sub
                 ElseIf kk2 > 0 Then
                     For i = 0 To kk2
                         data_row2 = data_set2.Tables(0).Rows(i)
-                        ListBox2.Items.Add(data_row2("acom"))
+                        ListBox2.Items.Add(data_row2("trea13"))
                     Next
                     ListBox2.Visible = True
                     ListBox2.BringToFront()
