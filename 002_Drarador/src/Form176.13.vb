@@ -61,7 +61,9 @@ Partial Public Class Form176
             ' passed to Prev can use another separator on other regional settings.
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 ' trea1 codes 0 to 9 map to a price-level label. Any other code leaves ComboBox6
                 ' unchanged.
                 If data_row22.Item("trea1") = "0" Then
@@ -108,7 +110,7 @@ Partial Public Class Form176
                     ComboBox6.Text = "Last purchase"
                 End If
             End If
-            ToolStripComboBox3.Text = data_row2.Item("trea14")
+            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22.Item("trea14")
             ListBox2.Visible = False
             TextBox7.Focus()
         Catch ex As Exception
@@ -187,7 +189,9 @@ Partial Public Class Form176
             ' hoo1 is 0 while the price level is being set and 1 only after it finishes. If
             ' anything in between throws, hoo1 stays 0.
             hoo1 = "0"
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 If data_row22.Item("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
                 ElseIf data_row22.Item("trea1") = "1" Then
