@@ -269,8 +269,9 @@ Partial Public Class Form176
                 data_set20 = New DataSet
                 data_adapter20.Fill(data_set20)
                 kk20 = data_set20.Tables(0).Rows.Count - 1
-                ' ComboBox19 is emptied before refilling so its entries are not duplicated.
+                ' ComboBox19 and ComboBox20 are emptied before refilling so their entries are not duplicated.
                 ComboBox19.Items.Clear()
+                ComboBox20.Items.Clear()
                 For i = 0 To kk20
                     data_row20 = data_set20.Tables(0).Rows.Item(i)
                     ' The blank first item is added only when at least one active row came back.
