@@ -85,7 +85,7 @@ Partial Public Class Form176
                     Else
                         If bas653 = "1" Then
                             With DataGridView1
-                                .Rows(i).Cells("Column55").Value = 1
+                                If Val(.Rows(i).Cells("Column55").Value) = 0 Then .Rows(i).Cells("Column55").Value = 1
                                 'ضريبة القيمة المضافة قبل شهر 11 // ضريبة القيمة المضافة في الاسعار قبل الضريبة 
                                 If bas191 = "1" Then
                                     If Column44.Visible = False Then 'ضريبة القيمة المضافة خاضعة
@@ -106,8 +106,8 @@ Partial Public Class Form176
                                     Else
                                         ' The rate text becomes a divisor: "0" gives 1, "5" gives
                                         ' 1.05 and "15" gives 1.15. A rate of three or more
-                                        ' characters, such as 2.5 or 100, matches no branch and
-                                        ' keeps the divisor from the previous row.
+                                        ' characters, such as 2.5 or 100, gives 1 plus the rate
+                                        ' divided by 100.
                                         Pvat = Val(.Rows(i).Cells("Column29").Value)
                                         If Pvat = "0" Then
                                             v1per1 = 1
@@ -115,6 +115,8 @@ Partial Public Class Form176
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
                                         Dim r21 As Decimal
                                         If Val(.Rows(i).Cells("Column55").Value) = "1" Then 'بضاعة مهداة من قبل الشركة
@@ -207,7 +209,6 @@ Partial Public Class Form176
                 Label22.Text = CDbl(mjme.ToString(countn))
                 TextBox40.Text = CDbl(mjmer.ToString(countn))
                 Label26.Text = Val(Label22.Text) - Val(TextBox40.Text.Trim)
-                TextBox41.Text = Val(Label26.Text) + Val(Label25.Text)
                 Label33.Text = CDbl(ajmaly.ToString(countn))
                 ' When bas653 is "0" no tax is charged, and the tax total is forced to 0.
                 If bas653 = "1" Then
@@ -215,6 +216,7 @@ Partial Public Class Form176
                 ElseIf bas653 = "0" Then 'No
                     Label25.Text = 0
                 End If
+                TextBox41.Text = Val(Label26.Text) + Val(Label25.Text)
 
             End If
             ' Tut runs even when first is not 0, so the totals are recalculated from the current
