@@ -107,7 +107,7 @@ Partial Public Class Form176
                         End If
 
                     End If
-                ElseIf t3 = "تصدير" Or t3 = "" Then
+                ElseIf t3 = "تصدير" Or t3 = "Export" Or t3 = "" Then
                     If data_row12("pricing") = "0" Then
                         d_price = data_row12("pro4")
                     ElseIf data_row12("pricing") = "1" Then
@@ -218,10 +218,10 @@ Partial Public Class Form176
 
                         d_price = data_row34("lpay")
                     Else
-                        query34 = "select * from treetable1 where mname = @mname"
+                        query34 = "select * from treetable1 where mnumber = @mnumber"
 
                         data_adapter34 = New SqlDataAdapter(query34, CSUD)
-                        data_adapter34.SelectCommand.Parameters.AddWithValue("@mname", t1)
+                        data_adapter34.SelectCommand.Parameters.AddWithValue("@mnumber", t1)
 
                         data_set34 = New DataSet
                         data_adapter34.Fill(data_set34)
