@@ -306,9 +306,9 @@ Partial Public Class Form176
                         sub1 = data_row11("sub1")
                         sub2 = data_row11("sub2")
 
-                        ' Unlike the price lookup, this ordering omits bkind. Among rows sharing
-                        ' the last date, the row picked can differ from the one used for pricing.
-                        query3 = "select * from " & bh2 & " where bdate <= @bdate order by bdate,orderz "
+                        ' Like the price lookup, this ordering includes bkind, so among rows sharing
+                        ' the last date the same row is picked as the one used for pricing.
+                        query3 = "select * from " & bh2 & " where bdate <= @bdate order by bdate,bkind,orderz "
                         data_adapter3 = New SqlDataAdapter(query3, CSUD)
                         data_adapter3.SelectCommand.Parameters.AddWithValue("@bdate", d5)
                         data_set3 = New DataSet
