@@ -1003,7 +1003,7 @@ Partial Public Class Form176
                                 End If
                             End If
                         ElseIf i1 = 26 Then
-                            If bas136 = "0" Or close_lan = "2" Then
+                            If bas136 = "0" And close_lan = "2" Then
                                 If text372 = "1" Then
                                     e.Graphics.DrawString(x, myFont1119, Brushes.Black, New RectangleF(text374free - 4, k, text373free, Convert.ToSingle(row_h)), stringFormat1119)
                                 End If
@@ -1019,7 +1019,7 @@ Partial Public Class Form176
                                 End If
                             End If
                         ElseIf i1 = 29 Then
-                            If bas136 = "0" Or close_lan = "2" Then
+                            If bas136 = "0" And close_lan = "2" Then
                                 If text394 = "1" Then
                                     e.Graphics.DrawString(x, myFont1119aqo, Brushes.Black, New RectangleF(text396free - 4, k, text395free, Convert.ToSingle(row_h)), stringFormat1119aqo)
                                 End If
@@ -1521,8 +1521,8 @@ Partial Public Class Form176
                     ' the leading number, so "1,250" counts as 1.
                     Dim text493211 As Decimal = Val(TextBox17.Text.Trim) - Val(Label41.Text.Trim)
                     text493211.ToString(countn)
-                    ' The Decimal is converted to text with the current culture when drawn.
-                    g.DrawString(text493211, myFont10, Brushes.Black, New RectangleF(text4859213, text48514, text48512, text48513), stringFormat10)
+                    ' The Decimal is converted to text with the countn format and the current culture when drawn.
+                    g.DrawString(text493211.ToString(countn), myFont10, Brushes.Black, New RectangleF(text4859213, text48514, text48512, text48513), stringFormat10)
                 End If
             End If
             '-------------------------------------------------------- end staments -----------------------------------------
