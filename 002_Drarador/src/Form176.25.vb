@@ -156,9 +156,10 @@ Partial Public Class Form176
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
+            Dim exp_table As DataTable = data_set3.Tables(0)
 
             For i = 0 To kk3
-                data_row3 = data_set3.Tables(0).Rows(i)
+                data_row3 = exp_table.Rows(i)
                 If i = 0 Then
                     r1_n1 = data_row3("v_end")
                     ' Example: date A with a_in 5 and a_out 5 nets 0 and is passed over. Date B
@@ -212,16 +213,16 @@ Partial Public Class Form176
             kk3 = data_set3.Tables(0).Rows.Count - 1
             Dim a_in As Decimal = "0"
             Dim a_out As Decimal = "0"
-            For i = 0 To kk3
+            For i As Integer = 0 To kk3
                 data_row3 = data_set3.Tables(0).Rows(i)
                 a_in += data_row3("a_in")
                 a_out += data_row3("a_out")
             Next
             Return a_in - a_out
         Catch ex As Exception
-            ' Any failure, including a DBNull in a_in or a_out, comes back as a balance of 0,
-            ' which callers treat the same as no stock.
-            Return CDec("0")
+            ' Any failure, including a DBNull in a_in or a_out, is passed on to the caller
+            ' rather than reported as a balance.
+            Throw
         End Try
     End Function
     Private Sub ToolStripMenuItem29_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem29.Click
