@@ -331,7 +331,7 @@ Partial Public Class Form176
 
                 If bas431 = 1 Or bas431 = 2 Or bas431 = 4 Then
                     ToolStripButton10_Click(sender, e) 'معالجة
-                ElseIf bas26 = 5 Then
+                ElseIf bas431 = 5 Then
                     ToolStripButton12_Click(sender, e) 'معالجة
                 End If
                 ToolStripTextBox1_Leave(sender, e) 'Leave
