@@ -97,6 +97,12 @@ Partial Public Class Form176
 
         End Try
     End Sub
+    Private enterRow176 As Integer = -1
+    Private Sub DataGridView2_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView2.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            enterRow176 = If(DataGridView2.CurrentRow Is Nothing, -1, DataGridView2.CurrentRow.Index)
+        End If
+    End Sub
     Private Sub DataGridView2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DataGridView2.KeyPress
         Try
 
@@ -105,9 +111,9 @@ Partial Public Class Form176
 
                 Dim r As Integer
                 Try
-                    ' This marks the row one above the current row. On the first row r becomes -1,
-                    ' Rows(-1) throws, and the outer Catch ends the handler without a message.
-                    r = DataGridView2.CurrentRow.Index.ToString() - 1
+                    ' This marks the row that was current when Enter was pressed, before the grid
+                    ' moved to the next row.
+                    r = If(enterRow176 >= 0, enterRow176, DataGridView2.CurrentRow.Index)
                 Catch ex As Exception
                     r = 0
                 End Try
@@ -128,7 +134,7 @@ Partial Public Class Form176
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
     End Sub
     Public Sub Inport_tabeea(t1 As String)
