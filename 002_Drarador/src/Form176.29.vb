@@ -9,15 +9,16 @@ Partial Public Class Form176
     Sub Tyt(ByVal tt1 As String, ByVal branch As String)
 
         Try
-            ' With ucda "1", this first lookup ignores the branch, so ownership is checked against
-            ' any invoice with this number.
+            ' With ucda "1", this first lookup checks ownership against the invoice with this
+            ' number in this branch.
             If ucda = "1" Then
                 dd1 = Val(tt1)
                 dd = Modify_num(dd1)
 
-                strSQL19 = "select * from bill2 where bnumber = @dd "
+                strSQL19 = "select * from bill2 where bill40 = @branch and bnumber = @dd "
 
                 data_adapter19 = New SqlClient.SqlDataAdapter(strSQL19, CSUD)
+                data_adapter19.SelectCommand.Parameters.AddWithValue("@branch", branch)
                 data_adapter19.SelectCommand.Parameters.AddWithValue("@dd", dd)
                 data_set19 = New DataSet
                 data_adapter19.Fill(data_set19)
@@ -34,7 +35,7 @@ Partial Public Class Form176
                             ' requested number.
                             strSQL20 = "select * from bill2 where bill40 = @branch and bname = @bname and bnumber < @dd and brank <= @urank order by bnumber"
                         ElseIf btm = "2" Then
-                            strSQL20 = "select * from bill2 where bill40 = @branch and bname = @bname and bnumber > @dd and brank <= @urank order by bnumber"
+                            strSQL20 = "select * from bill2 where bill40 = @branch and bname = @bname and bnumber > @dd and brank <= @urank order by bnumber desc"
                         End If
 
                         data_adapter20 = New SqlClient.SqlDataAdapter(strSQL20, CSUD)
@@ -49,6 +50,7 @@ Partial Public Class Form176
                             data_row20 = data_set20.Tables(0).Rows(kk20)
 
                             ToolStripTextBox1.Text = Val(data_row20("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             ' With no allowed invoice, the box is reset to now_number_bill and
                             ' nothing is loaded.
@@ -90,6 +92,7 @@ Partial Public Class Form176
                             data_row20 = data_set20.Tables(0).Rows(kk20)
 
                             ToolStripTextBox1.Text = Val(data_row20("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             MsgBox("عذراً لا يوجد فواتير خاصة بك", vbInformation + vbMsgBoxRight, "تنبيه")
                             ToolStripTextBox1.Text = now_number_bill
@@ -115,8 +118,8 @@ Partial Public Class Form176
             If kk18 >= 0 Then
                 data_row18 = data_set18.Tables(0).Rows(kk18)
 
-                ' The box shows now_number_bill here. For a stored invoice that value is replaced
-                ' below by the loaded bnumber.
+                ' The box shows now_number_bill here and keeps it: the sales invoice loaded below
+                ' becomes a new return, which Sa numbers from bill3.
                 ToolStripTextBox1.Text = now_number_bill
 
                 strsql15 = "select * from bill2 where bill40 = @branch and bnumber = @dd "
@@ -353,6 +356,7 @@ Partial Public Class Form176
                     If kk11 >= 0 Then
                         data_row11 = data_set11.Tables(0).Rows(kk11)
                         xcv2f4.Dispose()
+                        xcv2f4.Items.Clear()
 
                         xcv2f4.Items.Add(data_row11("unite1"))
                         xcv2f4.Items.Add(data_row11("unite2"))
@@ -372,6 +376,7 @@ Partial Public Class Form176
                     If kk11 >= 0 Then
                         data_row11 = data_set11.Tables(0).Rows(kk11)
                         xcv2.Dispose()
+                        xcv2.Items.Clear()
 
                         xcv2.Items.Add(data_row11("trem25"))
                         xcv2.Items.Add(data_row11("trem28"))
