@@ -112,7 +112,6 @@ Partial Public Class Form176
                     For f = "0" To cr11
                         qq7 = DataGridView1.Rows(f).Cells("Column7").Value() - DataGridView1.Rows(f).Cells("Column9").Value()
                         hh6 = DataGridView1.Rows(f).Cells("Column4").Value() & " " & DataGridView1.Rows(f).Cells("Column3").Value
-                        hh6 = DataGridView1.Rows(f).Cells("Column3").Value
                         qq8 = DataGridView1.Rows(f).Cells("Column7").Value()
                         hh8 = DataGridView1.Rows(f).Cells("Column4").Value
                         hh7 = DataGridView1.Rows(f).Cells("Column2").Value
