@@ -236,7 +236,7 @@ Partial Public Class Form176
 
                                 unit_1 = Val(DataGridView1.Rows(ron - 1).Cells("Column10").Value) / Val(DataGridView1.Rows(ron - 1).Cells("Column3").Value)
                                 unit_1 = unit_1.ToString(countn)
-                                DataGridView1.Rows(ron - 1).Cells("Column10").Value = unit_1
+                                DataGridView1.Rows(ron - 1).Cells("Column9").Value = unit_1
                                 If Val(DataGridView1.Rows(ron - 1).Cells("Column8").Value) > 0 Then
 
                                     Dim p_1 As Decimal
