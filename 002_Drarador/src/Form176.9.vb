@@ -32,7 +32,7 @@ Partial Public Class Form176
             data_adapter30.Fill(data_set30)
             kk30 = data_set30.Tables(0).Rows.Count - 1
             ' kk30 is the last row index, so this branch runs only when exactly one tree row
-            ' matches; with none or several, sa12 keeps its previous value.
+            ' matches; with none or several, sa12 is set to zero.
             If kk30 = "0" Then
                 data_row30 = data_set30.Tables(0).Rows(kk30)
                 name2 = data_row30("mcom")
@@ -59,6 +59,8 @@ Partial Public Class Form176
                     sa12 = "0"
                 End If
 
+            Else
+                sa12 = "0"
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A4124")
