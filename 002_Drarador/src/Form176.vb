@@ -258,7 +258,7 @@ Partial Public Class Form176
     ''' failed call.
     ''' </summary>
     <System.Runtime.InteropServices.DllImport("user32", EntryPoint:="ActivateKeyboardLayout", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True)> _
-   Public Shared Function ActivateKeyboardLayout(ByVal HKL As Long, ByVal flags As Long) As Long
+   Public Shared Function ActivateKeyboardLayout(ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     End Function
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
