@@ -157,6 +157,8 @@ Partial Public Class Form177
         End If
 
         If e.KeyChar = Chr(27) Then
+            ' The list is emptied first, so its Leave takes no suggestion.
+            ListBox2.Items.Clear()
             ListBox2.Visible = False
             TextBox7.Focus()
             TextBox7.SelectAll()
@@ -180,13 +182,15 @@ Partial Public Class Form177
     Private Sub ListBox2_Leave(sender As Object, e As EventArgs) Handles ListBox2.Leave
         Try
             Dim selacount As String
-            ' Leaving the list counts as a choice, so the next TextChanged skips the search.
+            ' Leaving the list counts as a choice, so writing it into TextBox2 skips the search.
             ado = "1"
             If ListBox2.Items.Count - 1 = "0" Then
                 selacount = ListBox2.Items.Item(0)
             Else
                 selacount = ListBox2.SelectedItem
             End If
+            If selacount IsNot Nothing Then TextBox2.Text = selacount
+            ado = "0"
             ListBox2.Visible = False
             TextBox7.Select()
             TextBox7.Focus()
@@ -238,6 +242,7 @@ Partial Public Class Form177
     End Sub
 
     Private Sub ToolStripMenuItem15_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click
+        If DataGridView1.CurrentRow Is Nothing OrElse DataGridView1.CurrentRow.IsNewRow Then Exit Sub
         uu = DataGridView1.CurrentRow.Index
         DataGridView1.Rows.RemoveAt(uu)
         coloring_rows_DataGridView(DataGridView1)
