@@ -8,7 +8,7 @@ Partial Public Class Form177
         Dim uuv As Decimal
         ' Adds rows 0 to cr11 as found by lap_datagridveiw1. Blank rows inside that range add 0.
         For r As Integer = 0 To cr11
-            DataGridView1.Rows(uu).Cells("Column8").Value = Val(DataGridView1.Rows(uu).Cells("Column7").Value) * Val(DataGridView1.Rows(uu).Cells("Column3").Value)
+            DataGridView1.Rows(r).Cells("Column8").Value = Val(DataGridView1.Rows(r).Cells("Column7").Value) * Val(DataGridView1.Rows(r).Cells("Column3").Value)
             uxx = uxx + Val(DataGridView1.Rows(r).Cells("Column3").Value)
             uuv = uuv + Val(DataGridView1.Rows(r).Cells("Column8").Value)
         Next r
@@ -85,8 +85,8 @@ Partial Public Class Form177
         End Try
     End Sub
     ''' <summary>
-    ''' Returns a_in minus a_out over all rows with v_end on or before t2. Any exception returns 0,
-    ''' which the caller reads as no stock at that date.
+    ''' Returns a_in minus a_out over all rows with v_end on or before t2. Null amounts count as 0.
+    ''' Any other exception is passed on to the caller.
     ''' </summary>
     Function jard_exp(t1 As String, t2 As String)
         Try
@@ -101,12 +101,12 @@ Partial Public Class Form177
             s_out = 0
             For n As Integer = 0 To kk3
                 Dim jard_row As DataRow = jard_set.Tables(0).Rows(n)
-                s_in += jard_row.Item("a_in")
-                s_out += jard_row.Item("a_out")
+                s_in += If(IsDBNull(jard_row.Item("a_in")), 0D, jard_row.Item("a_in"))
+                s_out += If(IsDBNull(jard_row.Item("a_out")), 0D, jard_row.Item("a_out"))
             Next n
             jard_exp = s_in - s_out
         Catch ex As Exception
-            jard_exp = 0
+            Throw
         End Try
     End Function
     Private Sub DataGridView1_DataError(sender As Object, e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
