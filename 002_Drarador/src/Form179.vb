@@ -177,6 +177,7 @@ Public Class Form179
                     ' The check stops a save with no valid number.
                     If bba <= 0 Then Return
                     updatee(bba)
+                    lod_card(bba)
                     ListView2.Items.Clear()
                     strSQL1 = "select * from libraa12 order by taa01 "
                     data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
@@ -249,21 +250,22 @@ Public Class Form179
 
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4209")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     ''' <summary>
-    ''' Rewrites a group by deleting the row with number t1 and inserting it again under the same
-    ''' number. The insert must come second, or the number would briefly exist twice. Each helper
-    ''' shows its own error and returns normally, so if the insert fails the group stays deleted.
+    ''' Rewrites a group by inserting it again under number t1 and then deleting the loaded row by
+    ''' its serial, so the number briefly exists twice. If the insert fails its error is passed on
+    ''' and the loaded row is kept.
     ''' </summary>
     Public Sub updatee(t1 As Integer)
         Try
-            delet_record1("libraa12", "taa01", t1)
             ' The rewritten row records the current user_name and the date from the picker, not
             ' the creator shown in ToolStripLabel4.
             insert_record001("libraa12", t1, dtt1, user_name, TextBox1.Text.Trim)
+            delet_record1("libraa12", "serial", sertt_lode)
             ' Accounts in treetable point at a group by its name in trea16, not by its number. A
             ' rename must therefore move every account still holding the old name, one row at a
             ' time by serial.
@@ -284,7 +286,7 @@ Public Class Form179
             End If
             MsgBox("تم تعديل البطاقة بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A4211")
+            Throw
         End Try
     End Sub
     Sub update_record1(table_name As String, t1 As String, t2 As String)
