@@ -385,8 +385,8 @@ e As EventArgs) Handles ToolStripButton2.Click
     End Sub
     ''' <summary>
     ''' Inserts one row into table_name. The table name goes into the SQL text as given, so callers
-    ''' pass only fixed names; only the values are parameters. Errors are shown here and not passed
-    ''' on, so the caller cannot tell whether the row was written.
+    ''' pass only fixed names; only the values are parameters. Errors are shown here and then passed
+    ''' on, so the caller can tell whether the row was written.
     ''' </summary>
     Public Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, _
                             ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, _
@@ -429,30 +429,51 @@ e As EventArgs) Handles ToolStripButton2.Click
             inscmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4209")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     ''' <summary>
     ''' Saves an edit by deleting every row whose taa01 equals t1 and inserting the form values
-    ''' under the same number, so the cheque keeps its number. The delete and the insert are
-    ''' separate commands on separate connections, and each shows its own error.
+    ''' under the same number, so the cheque keeps its number. The delete and the insert run in
+    ''' one transaction on one connection, so a failed insert leaves the old row in place.
     ''' </summary>
     Public Sub updatee(ByVal t1 As Integer)
+        Dim cn As New SqlConnection(CSUD)
         Try
+            cn.Open()
+            Dim tr As SqlTransaction = cn.BeginTransaction()
+            Try
+                Dim delcmd As New SqlCommand("delete from libraa06 where taa01 = @t2 ", cn, tr)
+                delcmd.Parameters.AddWithValue("@t2", CStr(t1))
+                delcmd.ExecuteNonQuery()
 
-            delet_record1("libraa06", "taa01", t1)
-
-            insert_record001("libraa06", t1, dtt1, ToolStripLabel4.Text, _
-              TextBox1.Text.Trim, ComboBox4.Text.Trim, _
-          ComboBox1.Text.Trim, ComboBox2.Text.Trim, Val(TextBox2.Text.Trim), _
-          Label6.Text, ComboBox3.Text.Trim, TextBox3.Text.Trim, _
-          TextBox4.Text.Trim, TextBox5.Text.Trim, chh1, chh2, chh3, ComboBox5.Text.Trim, _
-               "", "", "", "", "", "", "", "", "", _
-          "", "", "", "")
+                Dim vals() As String = {CStr(t1), dtt1, ToolStripLabel4.Text, _
+                  TextBox1.Text.Trim, ComboBox4.Text.Trim, _
+                  ComboBox1.Text.Trim, ComboBox2.Text.Trim, CStr(Val(TextBox2.Text.Trim)), _
+                  Label6.Text, ComboBox3.Text.Trim, TextBox3.Text.Trim, _
+                  TextBox4.Text.Trim, TextBox5.Text.Trim, CStr(chh1), CStr(chh2), CStr(chh3), ComboBox5.Text.Trim, _
+                  "", "", "", "", "", "", "", "", "", _
+                  "", "", "", ""}
+                Dim names(vals.Length - 1) As String
+                Dim inscmd As New SqlCommand("", cn, tr)
+                For i As Integer = 0 To vals.Length - 1
+                    names(i) = "@t" & (i + 1)
+                    inscmd.Parameters.AddWithValue(names(i), If(vals(i), ""))
+                Next
+                inscmd.CommandText = "insert into libraa06 values ( " + String.Join(",", names) + ")"
+                inscmd.ExecuteNonQuery()
+                tr.Commit()
+            Catch
+                tr.Rollback()
+                Throw
+            End Try
             MsgBox("تم تعديل الشيك بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4211")
+        Finally
+            cn.Close()
         End Try
 
 
@@ -777,7 +798,7 @@ e As EventArgs) Handles ToolStripButton3.Click
                         ' digit is read as tenths by adding a zero, so 12.5 gives 50.
                         If tt2.Length = 2 Then
                             tt2 = Val(tt2)
-                        ElseIf tt2 < 9 Then
+                        ElseIf tt2.Length = 1 Then
                             tt2 = tt2 + "0"
                         End If
 
@@ -1031,6 +1052,7 @@ e As EventArgs) Handles ToolStripButton3.Click
                     ' Example: left taa09 = 20 with pl2_183 = "82" gives x = 102 mm; top taa08 =
                     ' 15 with taa108 = 5 gives y = 20 mm.
                     .DrawString(f11, f_1, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f15) + Val(pl2_183)), CSng(Val(f14) + Val(pll_183)), CSng(f12), CSng(f13)), sf_1)
+                    f_1.Dispose()
 
                     f21 = data_row4.Item("taa06")
 
@@ -1060,6 +1082,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                     .DrawString(f21, f_2, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f25) + Val(pl2_183)), CSng(Val(f24) + Val(pll_183)), CSng(f22), CSng(f23)), sf_2)
+                    f_2.Dispose()
 
 
                     f7 = data_row4.Item("taa07")
@@ -1092,6 +1115,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                     .DrawString(f7, f_3, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f11) + Val(pl2_183)), CSng(Val(f10) + Val(pll_183)), CSng(f8), CSng(f9)), sf_3)
+                    f_3.Dispose()
 
                     f7 = data_row4.Item("taa08")
 
@@ -1121,6 +1145,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                     .DrawString("#" + f7 + "#", f_43, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_43)
+                    f_43.Dispose()
 
                     f7 = data_row4.Item("taa09")
                     f81 = data_row5.Item("taa46")
@@ -1149,6 +1174,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                     .DrawString(f7, f_44, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_44)
+                    f_44.Dispose()
 
                     f7 = data_row4.Item("taa10")
                     f81 = data_row5.Item("taa56")
@@ -1177,6 +1203,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                     .DrawString(f7, f_45, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_45)
+                    f_45.Dispose()
 
 
 
@@ -1207,6 +1234,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                     .DrawString(f7, f_46, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_46)
+                    f_46.Dispose()
 
                     ' The flags were saved from chh1 to chh3, so "1" means the box was ticked; an
                     ' unticked extra field is not printed.
@@ -1239,6 +1267,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                         .DrawString(f7, f_47, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_47)
+                        f_47.Dispose()
 
                     End If
 
@@ -1272,6 +1301,7 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                         .DrawString(f7, f_48, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_48)
+                        f_48.Dispose()
 
                     End If
 
@@ -1304,11 +1334,13 @@ e As EventArgs) Handles ToolStripButton3.Click
 
 
                         .DrawString(f7, f_49, System.Drawing.Brushes.Black, New RectangleF(CSng(Val(f111) + Val(pl2_183)), CSng(Val(f101) + Val(pll_183)), CSng(f81), CSng(f91)), sf_49)
+                        f_49.Dispose()
 
                     End If
 
                 End If
             End With
+            f.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4358")
         Finally
