@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class Form184
     Inherits System.Windows.Forms.Form
 
+    Private saaveOk As Boolean
+
     ''' <summary>
     ''' Resets the screen to a blank new template: reloads the list, proposes the next number and
     ''' puts every field back to its defaults.
@@ -29,9 +31,8 @@ Partial Public Class Form184
                     r1_n2 = r1_n1
                 Else
                     r1_n1 = data_row1("taa02")
-                    ' A value is skipped only when it equals the one just before it in taa02
-                    ' order, so equal values that are not adjacent in that order are listed again.
-                    If r1_n1 <> r1_n2 Then
+                    ' A value is skipped when it is already in the list, so each value is listed once.
+                    If Not ComboBox1.Items.Contains(r1_n1) Then
                         ComboBox1.Items.Add(r1_n1)
                         r1_n2 = r1_n1
                     End If
@@ -311,11 +312,11 @@ Partial Public Class Form184
             If boi = "n" Then
 
                 ' saave has its own Try/Catch, so a failed insert shows its message and the reset
-                ' below still runs.
+                ' below is skipped.
                 saave()
 
                 ' Resetting after the insert proposes the following number straight away.
-                ToolStripButton1_Click(sender, e)
+                If saaveOk Then ToolStripButton1_Click(sender, e)
 
             ElseIf boi = "o" Then
 
@@ -336,6 +337,7 @@ Partial Public Class Form184
     ''' Inserts the current screen as a new row in libraw01.
     ''' </summary>
     Sub saave()
+        saaveOk = False
         Try
             strSQL2 = "select * from libraw01 order by taa01"
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
@@ -368,6 +370,8 @@ Partial Public Class Form184
             cli42, cli41, cli40, cli39, Val(TextBox31.Text.Trim), Val(TextBox32.Text.Trim), Val(TextBox30.Text.Trim), Val(TextBox29.Text.Trim), Label29.Text, Label28.Text,
             cli49, cli48, cli47, cli46, Val(TextBox35.Text.Trim), Val(TextBox36.Text.Trim), Val(TextBox34.Text.Trim), Val(TextBox33.Text.Trim), Label32.Text, Label31.Text,
             cli56, cli55, cli54, cli53, Val(TextBox41.Text), Val(TextBox42.Text), go_left, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+
+            saaveOk = True
 
             ' 64 adds the information icon and 524288 right-aligns the text. This shows only if
             ' the insert did not throw.

@@ -29,9 +29,10 @@ Partial Public Class Form184
             ocmd_com.CommandText = "insert into " + table_name + " values ( " + String.Join(",", param_names) + ")"
             ocmd_com.ExecuteNonQuery()
         Catch ex As Exception
-            ' A4356 marks a failure while opening or inserting. The error is shown here and is not
-            ' thrown back to the caller.
+            ' A4356 marks a failure while opening or inserting. The error is shown here and then
+            ' thrown back to the caller, so saave and updatee skip their success steps.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4356")
+            Throw
         Finally
             ' Runs after a success or a failure, so the connection opened for this call is always
             ' closed.
@@ -58,8 +59,8 @@ Partial Public Class Form184
             ' A success message shown right-aligned for right-to-left text.
             MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
-            ' A4211 only covers errors raised in updatee itself. The delete and the insert each
-            ' catch and show their own errors.
+            ' The delete and the insert each show their own errors; a failed insert is also
+            ' passed on to here, so the success message above is skipped.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4211")
         End Try
     End Sub
