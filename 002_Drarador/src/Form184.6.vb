@@ -176,26 +176,25 @@ Partial Public Class Form184
                 ' The Single size is turned into text here. It is read back as a number the next
                 ' time the dialog opens.
                 Label4.Text = FontDialog1.Font.Size
-                ' Compares the whole style name, so this branch is taken only when Bold is the
-                ' only style flag set. The cli flag and the button colour are always set together
+                ' Reads the Bold flag itself, so this branch is taken whenever the font is bold,
+                ' whatever other style flags are set. The cli flag and the button colour are always set together
                 ' so they stay in step.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli105 = 1
                     Button105.BackColor = Color.Gold
                 Else
                     cli105 = 0
                     Button105.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli104 = 1
                     Button104.BackColor = Color.Gold
                 Else
                     cli104 = 0
                     Button104.BackColor = Color.Transparent
                 End If
-                ' Runs after the two single-style checks on purpose: a bold-italic font matches
-                ' neither exact string, so both buttons were just cleared and are lit again here.
-                ' Moving this block earlier would let those Else branches undo it.
+                ' Runs after the two single-style checks: a bold-italic font has already lit
+                ' both buttons above, and this block sets them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli105 = 1
                     Button105.BackColor = Color.Gold
@@ -249,14 +248,14 @@ Partial Public Class Form184
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label2.Text = FontDialog1.Font.Name
                 Label1.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli7 = 1
                     Button7.BackColor = Color.Gold
                 Else
                     cli7 = 0
                     Button7.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli6 = 1
                     Button6.BackColor = Color.Gold
                 Else
@@ -311,14 +310,14 @@ Partial Public Class Form184
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label11.Text = FontDialog1.Font.Name
                 Label7.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli14 = 1
                     Button14.BackColor = Color.Gold
                 Else
                     cli14 = 0
                     Button14.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli13 = 1
                     Button13.BackColor = Color.Gold
                 Else
@@ -375,14 +374,14 @@ Partial Public Class Form184
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label13.Text = FontDialog1.Font.Name
                 Label12.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli21 = 1
                     Button21.BackColor = Color.Gold
                 Else
                     cli21 = 0
                     Button21.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli20 = 1
                     Button20.BackColor = Color.Gold
                 Else
@@ -439,14 +438,14 @@ Partial Public Class Form184
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label15.Text = FontDialog1.Font.Name
                 Label14.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli28 = 1
                     Button28.BackColor = Color.Gold
                 Else
                     cli28 = 0
                     Button28.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli27 = 1
                     Button27.BackColor = Color.Gold
                 Else
@@ -503,14 +502,14 @@ Partial Public Class Form184
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label17.Text = FontDialog1.Font.Name
                 Label16.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli35 = 1
                     Button35.BackColor = Color.Gold
                 Else
                     cli35 = 0
                     Button35.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli34 = 1
                     Button34.BackColor = Color.Gold
                 Else
