@@ -49,23 +49,22 @@ Partial Public Class Form184
             Label34.Text = FontDialog1.Font.Size
             ' FontStyle is a flags enum, so ToString gives the exact set of names. Bold alone
             ' gives "Bold", and bold plus italic gives "Bold, Italic".
-            If FontDialog1.Font.Style.ToString = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli63 = 1
                 Button63.BackColor = Color.Gold
             Else
                 cli63 = 0
                 Button63.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli62 = 1
                 Button62.BackColor = Color.Gold
             Else
                 cli62 = 0
                 Button62.BackColor = Color.Transparent
             End If
-            ' This check must stay after the two single-style checks. For "Bold, Italic" both of
-            ' those checks fall into their Else branches and clear cli63 and cli62, and only this
-            ' block sets both back to 1.
+            ' This check follows the two single-style checks. For "Bold, Italic" both of those
+            ' checks already set cli63 and cli62 to 1, and this block sets them again.
             If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                 cli63 = 1
                 Button63.BackColor = Color.Gold
@@ -117,21 +116,21 @@ Partial Public Class Form184
             End If
             Label26.Text = FontDialog1.Font.Name
             Label25.Text = FontDialog1.Font.Size
-            If FontDialog1.Font.Style.ToString = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli42 = 1
                 Button42.BackColor = Color.Gold
             Else
                 cli42 = 0
                 Button42.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli41 = 1
                 Button41.BackColor = Color.Gold
             Else
                 cli41 = 0
                 Button41.BackColor = Color.Transparent
             End If
-            ' Must follow the two single-style checks, which clear both flags when the style is
+            ' Follows the two single-style checks, which already set both flags when the style is
             ' "Bold, Italic".
             If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                 cli42 = 1
@@ -180,21 +179,21 @@ Partial Public Class Form184
             End If
             Label29.Text = FontDialog1.Font.Name
             Label28.Text = FontDialog1.Font.Size
-            If FontDialog1.Font.Style.ToString = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli49 = 1
                 Button49.BackColor = Color.Gold
             Else
                 cli49 = 0
                 Button49.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli48 = 1
                 Button48.BackColor = Color.Gold
             Else
                 cli48 = 0
                 Button48.BackColor = Color.Transparent
             End If
-            ' Must follow the two single-style checks, which clear both flags when the style is
+            ' Follows the two single-style checks, which already set both flags when the style is
             ' "Bold, Italic".
             If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                 cli49 = 1
@@ -243,21 +242,21 @@ Partial Public Class Form184
             End If
             Label32.Text = FontDialog1.Font.Name
             Label31.Text = FontDialog1.Font.Size
-            If FontDialog1.Font.Style.ToString = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli56 = 1
                 Button56.BackColor = Color.Gold
             Else
                 cli56 = 0
                 Button56.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli55 = 1
                 Button55.BackColor = Color.Gold
             Else
                 cli55 = 0
                 Button55.BackColor = Color.Transparent
             End If
-            ' Must follow the two single-style checks, which clear both flags when the style is
+            ' Follows the two single-style checks, which already set both flags when the style is
             ' "Bold, Italic".
             If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                 cli56 = 1
