@@ -296,6 +296,7 @@ Public Class Form188
             ' rer is the index of the row just added. Every Rows.Add below is followed by rer + 1,
             ' so the two must stay paired.
             rer = -1
+            Label7.Text = 0
 
 
 
@@ -507,7 +508,7 @@ Public Class Form188
                     data_row1 = data_set1.Tables(0).Rows(i)
                     If i = 0 Then
                         ' Label7 is only written when at least one invoice row comes back. With no
-                        ' invoices it keeps its previous text.
+                        ' invoices it keeps the 0 set at the start of the run.
                         Label7.Text = Math.Abs(lastx3)
                     End If
 
@@ -887,6 +888,11 @@ Public Class Form188
             data_adapter4.Fill(data_set4)
             Dim kk14 As Integer = data_set4.Tables(0).Rows.Count - 1
 
+            If PictureBox1.Image IsNot Nothing Then
+                Dim oldImage As Image = PictureBox1.Image
+                PictureBox1.Image = Nothing
+                oldImage.Dispose()
+            End If
 
             If kk14 = 0 Then
 
@@ -897,7 +903,7 @@ Public Class Form188
 
 
             Else
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
 
             Dim ms1 As New MemoryStream()
