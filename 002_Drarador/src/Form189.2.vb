@@ -11,6 +11,7 @@ Partial Public Class Form189
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Try
             Cursor = System.Windows.Forms.Cursors.WaitCursor
+            ToolStripButton1.Enabled = False
             ' j and h accumulate the invoice-level price and fdiscount, each counted once per
             ' invoice.
             Dim j As Decimal
@@ -44,7 +45,7 @@ Partial Public Class Form189
             ' Each filter is dropped under its own condition. ComboBox2 holding the show-all text
             ' drops the bill40 filter. PL holding the all-warehouses text drops the place filter.
             ' An empty Label26 drops the amo1 filter.
-            If ComboBox2.Text = "عرض الكل" Then
+            If ComboBox2.Text = "" Or ComboBox2.Text = "عرض الكل" Then
                 If PL = "كل المستودعات" Then
                     ' RadioButton1 selects bill16 'i2', RadioButton4 selects 'i18', RadioButton2
                     ' selects 'i1', and RadioButton3 applies no bill16 filter. If none is checked,
@@ -277,6 +278,8 @@ Partial Public Class Form189
             ' Returns come from bill3 with their own bill16 codes: 'i4' for RadioButton1, 'i3' for
             ' RadioButton2, and no bill16 filter for RadioButton3. They are totalled separately
             ' into the rtot_ values and rVAT1.
+            rtot_b = 0
+            rtot_h = 0 : rtot_t = 0 : rtot_d = 0 : rtot_p = 0 : rVAT1 = 0
             If CheckBox1.Checked = True Then
                 If ComboBox2.Text = "" Or ComboBox2.Text = "عرض الكل" Then
                     If PL = "كل المستودعات" Then
@@ -475,6 +478,7 @@ Partial Public Class Form189
             ' Runs on both success and failure, so the wait cursor and the progress bar are always
             ' reset.
             Cursor = System.Windows.Forms.Cursors.Default
+            ToolStripButton1.Enabled = True
             ProgressBar1.Value = 0
         End Try
     End Sub
