@@ -96,8 +96,8 @@ Partial Public Class Form19
                     End If
                     '---------------------------------
                     If amlla <> ComboBox5.Text And amlla = bas42 Then
-                        If deb > 0 Then deb = deb / Val(TextBox2.Text)
-                        If cre > 0 Then cre = cre / Val(TextBox2.Text)
+                        If deb > 0 Then deb = deb / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
+                        If cre > 0 Then cre = cre / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                     ElseIf amlla <> ComboBox5.Text And amlla <> bas42 Then
                         deb11 = deb
                         cre11 = cre
@@ -105,8 +105,8 @@ Partial Public Class Form19
                         ' then divided by TextBox2. For example, 100 at rate 3 with TextBox2 = 1.5
                         ' gives 100 * 3 / 1.5 = 200. deb11 and cre11 keep the amounts before this
                         ' step.
-                        If deb > 0 Then deb = (deb * taamlla) / Val(TextBox2.Text)
-                        If cre > 0 Then cre = (cre * taamlla) / Val(TextBox2.Text)
+                        If deb > 0 Then deb = (deb * taamlla) / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
+                        If cre > 0 Then cre = (cre * taamlla) / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                     End If
                     '--------------------------------
                     insert_record003("drarador016", data_row2("dedate"), CDbl(Format(deb, countn)), CDbl(Format(cre, countn)), acc_name1, data_row2("declaration"), "0", data_row2("acunt4"), data_row2("acunt5"), "0", data_row2("bkind"), Val(data_row2("bnumber")), data_row2("orderz"), acc_name3, "0", acc_code, acc_name4, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", tarkhname)
