@@ -159,7 +159,7 @@ Public Class Form190
             For j = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(j)
                 If j = 0 Then
-                    ComboBox5.Items.Add("")
+                    ComboBox1.Items.Add("")
                     bvb = data_row2("taa05")
                     ComboBox1.Items.Add(bvb)
                     bvb1 = bvb
@@ -1030,10 +1030,10 @@ hhhh:
                 Dim nuk As Integer = DataGridView1.CurrentCell.ColumnIndex
                 Dim nuk1 As Integer = DataGridView1.CurrentRow.Index.ToString()
                 ' If this read throws, for example when the cell holds DBNull, the exception is
-                ' swallowed and mhm keeps the card from an earlier click.
+                ' swallowed and mhm is cleared so no earlier card is kept.
                 mhm = DataGridView1.Rows(nuk1).Cells("Column4").Value
             Catch Ex As Exception
-
+                mhm = Nothing
             End Try
         End If
 
