@@ -106,7 +106,7 @@ Public Class Form191
                     DataGridView1.Rows(i).Cells("Column3").Value = data_row1.Item("declaration")
                     ' Val turns a non-numeric or empty value into 0. For example, price 115 and
                     ' amo5 15 give 100.
-                    DataGridView1.Rows(i).Cells("Column9").Value = Val(data_row1.Item("price")) - Val(data_row1.Item("amo5"))
+                    DataGridView1.Rows(i).Cells("Column9").Value = Val(data_row1.Item("price").ToString) - Val(data_row1.Item("amo5").ToString)
                     DataGridView1.Rows(i).Cells("Column17").Value = data_row1.Item("amo5")
                     DataGridView1.Rows(i).Cells("Column10").Value = data_row1.Item("price")
                     DataGridView1.Rows(i).Cells("Column16").Value = data_row1.Item("bill40")
@@ -140,9 +140,11 @@ Public Class Form191
         ToolStripTextBox1_TextChanged(sender, e)
     End Sub
     Dim mhm As Integer
+    Dim mhm_ok As Boolean
     Private Sub DataGridView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseDoubleClick
         ' In a double click, the first click's MouseUp has already stored that row's number in
         ' mhm.
+        If Not mhm_ok Then Exit Sub
         number = mhm
         Dim f = New Form167
         f.Show()
@@ -152,10 +154,12 @@ Public Class Form191
             Try
                 Dim a = DataGridView1.CurrentCell.ColumnIndex
                 Dim b As Integer = DataGridView1.CurrentRow.Index.ToString
-                ' If the conversion fails, the exception is swallowed and mhm keeps the number
-                ' from the last successful click.
+                ' If the conversion fails, the exception is swallowed and the clicked row is
+                ' marked as having no usable number.
                 mhm = DataGridView1.Rows(b).Cells("Column7").Value
+                mhm_ok = True
             Catch ex As Exception
+                mhm_ok = False
             End Try
         End If
     End Sub
