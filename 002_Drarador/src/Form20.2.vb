@@ -74,8 +74,10 @@ Partial Public Class Form20
 
 
                 dooo_20 = 1
-                c = c + Val(DataGrid1.Item(row, 0).ToString.Trim)
-                d = d + Val(DataGrid1.Item(row, 1).ToString.Trim)
+                If (Val(DataGrid1.Item(row, 0).ToString.Trim) <> 0) Xor (Val(DataGrid1.Item(row, 1).ToString.Trim) <> 0) Then
+                    c = c + Val(DataGrid1.Item(row, 0).ToString.Trim)
+                    d = d + Val(DataGrid1.Item(row, 1).ToString.Trim)
+                End If
 
             Next
 
@@ -188,8 +190,8 @@ Partial Public Class Form20
                 n22 = Modify_table(n22)
 
                 ' Only rows with exactly one nonzero side are written. A row with both sides
-                ' nonzero, or both zero, is skipped silently. Its amounts still counted in the
-                ' totals, so a 100/100 row passes the balance check but saves nothing.
+                ' nonzero, or both zero, is skipped silently. Its amounts are left out of the
+                ' totals as well, so the balance check covers only the rows that are saved.
                 If (DataGrid1.Item(i, 0) <> 0 And DataGrid1.Item(i, 1) = 0) Or (DataGrid1.Item(i, 0) = 0 And DataGrid1.Item(i, 1) <> 0) Then
                     ' Each insert opens its own connection and reports its own error in a message
                     ' box without throwing. The loop carries on with the remaining tables and

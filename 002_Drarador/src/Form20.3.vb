@@ -493,8 +493,10 @@ Partial Public Class Form20
             c = 0
             d = 0
             For i = 0 To cr11
-                c = c + Val(DataGrid1.Item(i, 0).ToString)
-                d = d + Val(DataGrid1.Item(i, 1).ToString)
+                If (Val(DataGrid1.Item(i, 0).ToString) <> 0) Xor (Val(DataGrid1.Item(i, 1).ToString) <> 0) Then
+                    c = c + Val(DataGrid1.Item(i, 0).ToString)
+                    d = d + Val(DataGrid1.Item(i, 1).ToString)
+                End If
             Next i
             If c <> d Or (c = 0 And d = 0) Then
                 GroupBox8.Visible = True
