@@ -34,9 +34,9 @@ Partial Public Class Form20
             If yy <> RowIndex1 Then
                 xx = 1
             End If
-            ' Only applies when ListBox5 holds at least two accounts. Moving past its last index
+            ' Only applies when ListBox5 holds at least one account. Moving past its last index
             ' while new_acounts is 0 shows the GroupBox9 prompt instead of editing the row.
-            If ListBox5.Items.Count - 1 > 0 Then
+            If ListBox5.Items.Count > 0 Then
                 If RowIndex1 > ListBox5.Items.Count - 1 And new_acounts = 0 Then
                     GroupBox9.Visible = True
                     GroupBox9.BringToFront()
