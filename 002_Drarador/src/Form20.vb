@@ -43,12 +43,13 @@ Partial Public Class Form20
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         ' Every row is checked against both values. This method only ever sets nu and na to 1, so
         ' callers must reset them before calling. Label30 ends up naming the last matching
         ' account.
         For i = 0 To (data_set.Tables(0).Rows.Count - 1)
-            data_row = data_set.Tables("treetable").Rows(i)
+            data_row = data_set.Tables(0).Rows(i)
             ' The number is compared as is. For the name, only the stored value is trimmed, so the
             ' caller should pass a trimmed name.
             If data_row.Item("anumber") = anumber Then
@@ -312,7 +313,10 @@ ByVal e As System.EventArgs) Handles MyBase.Load
 
             ' If urank is less than the entry's brank, loading stops here. The grid is not filled
             ' and no totals or button states are set.
-            If urank < DomainUpDown1.Text Then Exit Sub
+            If urank < DomainUpDown1.Text Then
+                Cursor = Cursors.Default
+                Exit Sub
+            End If
             DisplayResults()
             DataGrid1.DataSource = data_set.Tables(0)
 
