@@ -132,14 +132,17 @@ Public Class Form201
             End If
 
             ' The card stores the mobile as Val() gives it (no leading 0), so it is matched the same way.
-            strSQL2 = "select * from libraa08 where taa05 = @name1 "
+            strSQL2 = "select * from libraa08 where taa05 like @name1 + '%' "
             data_adapter2 = New SqlDataAdapter(strSQL2, csUD)
             data_adapter2.SelectCommand.Parameters.AddWithValue("@name1", Val(name1) & "")
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            ' kk2 = 0 means exactly one row. Zero or several rows go on to the next lookup.
-            If kk2 = 0 Then
+            ' kk2 = 0 means exactly one code starts with the text, and it is picked only when it
+            ' equals the text. Otherwise the search goes on to the next lookup; when several codes
+            ' start with it, the list below is searched with the code as stored, so it offers them.
+            Dim several_codes As Boolean = kk2 > 0
+            If kk2 = 0 AndAlso data_set2.Tables(0).Rows(0)("taa05").ToString().Trim() = Val(name1) & "" Then
                 data_row2 = data_set2.Tables(0).Rows(kk2)
                 Label29.Text = data_row2("taa05")
                 Label2.Text = data_row2("taa04")
@@ -191,7 +194,7 @@ Public Class Form201
             strSQL2 = "select * from libraa08 where taa05 like '%' + @name1 + '%' or taa04 like '%' + @name1 + '%' or taa06 like '%' + @name1 + '%' order by taa05 asc"
 
             data_adapter2 = New SqlDataAdapter(strSQL2, csUD)
-            data_adapter2.SelectCommand.Parameters.AddWithValue("@name1", name1)
+            data_adapter2.SelectCommand.Parameters.AddWithValue("@name1", If(several_codes, Val(name1) & "", name1))
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
