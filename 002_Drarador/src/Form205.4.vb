@@ -135,7 +135,7 @@ Partial Public Class Form205
             ListView2.Items.Clear()
             ' Only one search box holds text at a time. Clearing TextBox1 reruns its handler with
             ' empty text, which hides ListBox1.
-            TextBox1.Text = ""
+            If TextBox3.Text <> "" Then TextBox1.Text = ""
             Dim searchText As String
             searchText = TextBox3.Text.Trim
             ' Fewer than two characters hides the list without querying.
