@@ -100,7 +100,7 @@ Partial Public Class Form205
                 qbrow1 = 1
                 If CheckBox8.Checked = True Then
                     If sift1 = 1 Then
-                        strSQL6 = "select * from bill2 where bdate = @strtdate and bill4 >= @s_time or bdate = @enddate and bill4 <= @E_time order by bdate,orderz"
+                        strSQL6 = "select * from bill2 where bdate = @strtdate and bill4 >= @s_time and bill4 <= @E_time order by bdate,orderz"
                     ElseIf sift1 = 2 Then
                         strSQL6 = "select * from bill2 where bdate = @strtdate and bill4 >= @s_time or bdate = @enddate and bill4 <= @E_time order by bdate,orderz"
                     ElseIf sift1 = 3 Then
