@@ -35,6 +35,7 @@ Public Class Form206
     Dim enddate As String
     Public i_kode As String
     Public mhm As String
+    Dim filling As Boolean
 
     Private Sub TextBox2_Leave(sender As Object, e As EventArgs) Handles TextBox2.Leave
         Try
@@ -279,6 +280,10 @@ Public Class Form206
         Process1_Exited(sender, e)
     End Sub
     Private Sub Process1_Exited(sender As Object, e As EventArgs) Handles Process1.Exited
+        If filling Then
+            Exit Sub
+        End If
+        filling = True
         Try
             Me.Cursor = Cursors.WaitCursor
             ' DateTimePicker1 is the start and DateTimePicker2 the end. Both ends are inclusive.
@@ -288,7 +293,7 @@ Public Class Form206
             enddate = Format(DateTimePicker2.Value, "yyyy/MM/dd")
 
 
-            Dim strcountry As String
+            Dim strcountry As String = ""
             Dim Iij As Integer = -1
             DataGridView2.Rows.Clear()
             ' Filters have a precedence. A licence name wins, and then only status and dates
@@ -298,7 +303,7 @@ Public Class Form206
                 If ComboBoxEx4.Text = "عرض الكل" Then
                     strSQL2 = "select * from libraa31 where taa09 =@taa09 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                 Else
-                    strSQL2 = "select * from libraa31 where taa09 =@taa09 and taa22 ='" + ComboBoxEx4.Text + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                    strSQL2 = "select * from libraa31 where taa09 =@taa09 and taa22 =@taa22 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                 End If
             Else
 
@@ -310,9 +315,9 @@ Public Class Form206
                         strSQL2 = "select * from libraa31 where taa02 =@taa02 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
                         If ComboBoxEx3.Text = "عرض الكل" Then
-                            strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa02 =@taa02 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                            strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa02 =@taa02 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                         Else
-                            strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa14 ='" + ComboBoxEx3.Text + "' and taa02 =@taa02 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                            strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa14 =@taa14 and taa02 =@taa02 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                         End If
 
                     End If
@@ -324,7 +329,7 @@ Public Class Form206
                     If ComboBoxEx4.Text = "عرض الكل" Then
                         strSQL2 = "select * from libraa31 where taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     End If
                 ElseIf TextBox1.Text = "" And ComboBoxEx1.Text <> "عرض الكل" And ComboBoxEx2.Text = "عرض الكل" And ComboBoxEx3.Text = "عرض الكل" Then
 
@@ -343,9 +348,9 @@ Public Class Form206
                         strcountry = "E"
                     End If
                     If ComboBoxEx4.Text = "عرض الكل" Then
-                        strSQL2 = "select * from libraa31 where taa02 like'" + strcountry + "%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa02 like @country + '%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa02 like'" + strcountry + "%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa02 like @country + '%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     End If
                 ElseIf TextBox1.Text = "" And ComboBoxEx1.Text <> "عرض الكل" And ComboBoxEx2.Text = "عرض الكل" And ComboBoxEx3.Text <> "عرض الكل" Then
                     strcountry = Me.ComboBoxEx1.Text.Trim
@@ -361,21 +366,21 @@ Public Class Form206
                         strcountry = "E"
                     End If
                     If ComboBoxEx4.Text = "عرض الكل" Then
-                        strSQL2 = "select * from libraa31 where taa14 ='" + Me.ComboBoxEx3.Text.Trim + "' and taa02 like'" + strcountry + "%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa14 =@taa14 and taa02 like @country + '%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa14 ='" + Me.ComboBoxEx3.Text.Trim + "' and taa02 like'" + strcountry + "%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa14 =@taa14 and taa02 like @country + '%' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     End If
                 ElseIf TextBox1.Text = "" And ComboBoxEx1.Text = "عرض الكل" And ComboBoxEx2.Text <> "عرض الكل" And ComboBoxEx3.Text = "عرض الكل" Then
                     If ComboBoxEx4.Text = "عرض الكل" Then
-                        strSQL2 = "select * from libraa31 where taa16 ='" + Me.ComboBoxEx2.Text.Trim + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa16 =@taa16 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa16 ='" + Me.ComboBoxEx2.Text.Trim + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa16 =@taa16 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     End If
                 ElseIf TextBox1.Text = "" And ComboBoxEx1.Text = "عرض الكل" And ComboBoxEx2.Text = "عرض الكل" And ComboBoxEx3.Text <> "عرض الكل" Then
                     If ComboBoxEx4.Text = "عرض الكل" Then
-                        strSQL2 = "select * from libraa31 where taa14 ='" + ComboBoxEx3.Text.Trim + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa14 =@taa14 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa14 ='" + ComboBoxEx3.Text.Trim + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa14 =@taa14 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     End If
                 Else
                     ' Combinations not listed above, such as country with edition or edition with
@@ -383,14 +388,18 @@ Public Class Form206
                     If ComboBoxEx4.Text = "عرض الكل" Then
                         strSQL2 = "select * from libraa31 where taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='" + ComboBoxEx4.Text + "' and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 =@taa22 and taa06 >='" + strtdate + "' and taa06 <='" + enddate + "' order by taa06 DESC,taa15 DESC"
                     End If
                 End If
             End If
-            ' Both parameters are always added. Query texts that don't name one leave it unused.
+            ' All parameters are always added. Query texts that don't name one leave it unused.
             data_adapter2 = New SqlClient.SqlDataAdapter(strSQL2, CSUD)
             data_adapter2.SelectCommand.Parameters.AddWithValue("@taa09", TextBox2.Text.Trim)
             data_adapter2.SelectCommand.Parameters.AddWithValue("@taa02", TextBox1.Text.Trim)
+            data_adapter2.SelectCommand.Parameters.AddWithValue("@taa22", ComboBoxEx4.Text)
+            data_adapter2.SelectCommand.Parameters.AddWithValue("@taa14", ComboBoxEx3.Text.Trim)
+            data_adapter2.SelectCommand.Parameters.AddWithValue("@taa16", ComboBoxEx2.Text.Trim)
+            data_adapter2.SelectCommand.Parameters.AddWithValue("@country", strcountry)
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2)
             kk2 = data_set2.Tables(0).Rows.Count - 1
@@ -474,6 +483,7 @@ Public Class Form206
             Me.Cursor = Cursors.Default
 
             ProgressBar1.Value = 0
+            filling = False
 
         End Try
     End Sub
