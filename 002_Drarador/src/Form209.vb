@@ -37,6 +37,7 @@ Public Class Form209
     Dim boi As String
     Dim dtt1 As String
     Dim kindd_02 As String
+    Dim ins_failed As Boolean
 
     Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
         Me.Close()
@@ -384,6 +385,9 @@ Public Class Form209
             ' edited card stays on screen.
             If boi = "n" Then
                 Call saave()
+                If ins_failed Then
+                    Exit Sub
+                End If
                 Call ToolStripButton1_Click(sender, e)
             ElseIf boi = "o" Then
                 ' A current number of 0 or less saves nothing.
@@ -402,6 +406,7 @@ Public Class Form209
     End Sub
     Sub saave()
         Try
+            ins_failed = False
             ' The number is worked out again here instead of taken from bba. The card is saved
             ' under the highest existing taa01 plus one, which can differ from the number shown if
             ' rows were added after the form was reset.
@@ -433,6 +438,12 @@ Public Class Form209
                 ' Nothing and is stored as an empty string.
                 Call insert_record001("drarador45", tatt888, ToolStripLabel4.Text, TextBox10.Text.Trim, dtt1, DomainUpDown2.Text.Trim, DataGridView1.Rows(hh435).Cells("Column2").Value, TextBox2.Text.Trim, ComboBox6.Text.Trim, DataGridView1.Rows(hh435).Cells("Column1").Value, TextBox3.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox5.Text.Trim, TextBox6.Text.Trim, TextBox5.Text.Trim, TextBox11.Text.Trim, TextBox12.Text.Trim, rrr1, DomainUpDown1.Text, ComboBox2.Text, DataGridView1.Rows(hh435).Cells("Column12").Value, DataGridView1.Rows(hh435).Cells("Column13").Value, TextBox7.Text.Trim, "2", TextBox9.Text.Trim, Label16.Text, Label13.Text, ComboBox7.Text, TextBox8.Text.Trim, ComboBox1.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             Next
+            If ins_failed Then
+                ' The rows already written stay under tatt888, so saving again stores the card over
+                ' them as an edit does.
+                boi = "o" : bba = tatt888
+                Exit Sub
+            End If
 
             If close_lan = "1" Or close_lan = "3" Then
 
@@ -525,6 +536,7 @@ Public Class Form209
             oCmd1.CommandText = "insert into " & table_name & " values ( " & String.Join(",", par_names) & ")"
             oCmd1.ExecuteNonQuery()
         Catch ex As Exception
+            ins_failed = True
 
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
 
@@ -543,6 +555,7 @@ Public Class Form209
     ''' </summary>
     Sub updatee(ByVal t1 As Integer)
         Try
+            ins_failed = False
             Call delet_record1("drarador45", "taa01", t1)
             ' taa02 is written from user_name, so an edit records the current user rather than the
             ' one shown in ToolStripLabel4.
@@ -554,6 +567,9 @@ Public Class Form209
                 Call insert_record001("drarador45", t1, user_name, TextBox10.Text.Trim, dtt1, DomainUpDown2.Text.Trim, DataGridView1.Rows(kkk34).Cells("Column2").Value, TextBox2.Text.Trim, ComboBox6.Text.Trim, DataGridView1.Rows(kkk34).Cells("Column1").Value, TextBox3.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox5.Text.Trim, TextBox6.Text.Trim, TextBox5.Text.Trim, TextBox11.Text.Trim, TextBox12.Text.Trim, rrr1, DomainUpDown1.Text, ComboBox2.Text, DataGridView1.Rows(kkk34).Cells("Column12").Value, DataGridView1.Rows(kkk34).Cells("Column13").Value, TextBox7.Text.Trim, "2", TextBox9.Text.Trim, Label16.Text, Label13.Text, ComboBox7.Text, TextBox8.Text.Trim, ComboBox1.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             Next
+            If ins_failed Then
+                Exit Sub
+            End If
 
 
             If close_lan = "1" Or close_lan = "3" Then
@@ -919,9 +935,9 @@ Public Class Form209
                 o1 = Format(dtp1.Value, "yyyy/MM/dd")
 
             Else
-                ' For any other day only the day number is lowered by one and zero-padded, so day
-                ' 15 gives 14.
-                Dim k777 As String = k555 - 1
+                ' For any other day the day number is lowered by one, capped at the last day of the
+                ' end month, and zero-padded, so day 15 gives 14.
+                Dim k777 As String = Math.Min(CInt(k555) - 1, Date.DaysInMonth(new_year, new_month))
                 If k777 <= 9 Then
                     k777 = "0" & k777
                 Else
@@ -1067,7 +1083,7 @@ Public Class Form209
             ' This reads the header row and all staff rows of the card. The code treats the first
             ' row returned as the header row, and every later row becomes a staff line numbered by
             ' i, starting at 1.
-            strSQL2 = "select * from drarador45 where taa01 = @ino1 order by taa28 "
+            strSQL2 = "select * from drarador45 where taa01 = @ino1 order by taa24 "
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             data_adapter2.SelectCommand.Parameters.AddWithValue("@ino1", ino1)
             data_set2 = New DataSet
