@@ -6,7 +6,7 @@ Public Class Form21
     Dim strSQL17 As String
     Dim kk17 As Integer
     Dim Item As New ListViewItem
-    Dim i_col As Integer
+    Dim i_col As Integer = 1
     Dim selview As String
     Dim ne_n As String
     Dim ser17 As Integer
@@ -180,6 +180,7 @@ Public Class Form21
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         ' Templates are matched by their text, so every row whose taa02 equals utxt is deleted.
         delet_record90("libraa11", "taa02", utxt)
+        ToolStripButton1_Click(sender, e)
         lod_view()
     End Sub
 
