@@ -54,6 +54,7 @@ Public Class Form210
     ''' </summary>
     Dim lod172 As Integer = 1
     Dim mhm209_i As Integer
+    Dim filter_clearing As Boolean
 
     Private Sub Form210_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -413,7 +414,10 @@ Public Class Form210
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         Try
 
+            If filter_clearing Then Exit Sub
+            filter_clearing = True
             ComboBox1.Text = ""
+            filter_clearing = False
 
             Dim dd As String = TextBox1.Text.Trim
 
@@ -505,7 +509,10 @@ Public Class Form210
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         Try
             ' Picking a line of business clears the text search so only one filter applies.
+            If filter_clearing Then Exit Sub
+            filter_clearing = True
             TextBox1.Text = ""
+            filter_clearing = False
 
             Dim dd As String = ComboBox1.Text.Trim
 
