@@ -1111,9 +1111,9 @@ Partial Public Class Form212
                     CheckBox107.Checked = False
                 End If
                 If Val(g.Item("uashowp")) = "1" Then
-                    CheckBox118.Checked = True
+                    CheckBox106.Checked = True
                 ElseIf Val(g.Item("uashowp")) = "0" Then
-                    CheckBox118.Checked = False
+                    CheckBox106.Checked = False
                 End If
                 If Val(g.Item("uc114")) = "1" Then
                     CheckBox258.Checked = True
