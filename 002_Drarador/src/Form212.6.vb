@@ -419,6 +419,7 @@ Partial Public Class Form212
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4006")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -436,6 +437,7 @@ Partial Public Class Form212
             oCmd1.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4599")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
