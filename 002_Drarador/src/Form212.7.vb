@@ -1134,7 +1134,7 @@ Partial Public Class Form212
             Else
                 uashows = "0"
             End If
-            If CheckBox118.Checked = True Then
+            If CheckBox106.Checked = True Then
                 uashowp = "1"
             Else
                 uashowp = "0"
