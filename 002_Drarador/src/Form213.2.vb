@@ -173,8 +173,8 @@ Partial Public Class Form213
                 Me.TextBox4.Text = data_row6("taa07")
                 dooo1 = "1"
                 Me.TextBox3.Text = data_row6("taa06")
-                If Val(data_row6("taa29")) <= 1 Then
-                    Me.Label52.Text = "هاتف الصيانة"
+                If Val(data_row6("taa08")) <= 1 Then
+                    Me.Label29.Text = "هاتف الصيانة"
                 ElseIf Val(data_row6("taa08")) = 2 Then
                     Me.Label29.Text = "جوال الصيانة"
                 ElseIf Val(data_row6("taa08")) = 3 Then
@@ -293,19 +293,21 @@ Partial Public Class Form213
             Me.ToolStrip2.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
             Call Chk_sms_acc()
             Call Chk_sms_change()
+            If ff208_number2 < 1 Then
+                Me.ToolStripButton1_Click(sender, e)
+            End If
             If ff208_number1 >= 1 Then
                 Me.TextBox5.Text = ff208_number1
                 lode_contact(Val(Me.TextBox5.Text.Trim))
                 ff208_number1 = 0
             End If
-            ' Only numbers above 1 open an existing report; 1 or less starts a new one. Both ff208
-            ' values are zeroed after use so the next opening of the form does not reuse them.
-            If ff208_number2 > 1 Then
+            ' Only numbers of 1 or more open an existing report; anything lower starts a new one
+            ' before the request is loaded. Both ff208 values are zeroed after use so the next
+            ' opening of the form does not reuse them.
+            If ff208_number2 >= 1 Then
                 Me.ToolStripTextBox1.Text = ff208_number2
                 Me.ToolStripTextBox1_Leave(sender, e)
                 ff208_number2 = 0
-            Else
-                Me.ToolStripButton1_Click(sender, e)
             End If
 
         Catch ex As Exception
@@ -415,6 +417,7 @@ Partial Public Class Form213
             ' numbered bba is being edited. Only the new-report path resets the form afterwards.
             If boi = "n" Then
                 saave()
+                If Not saved_ok Then Exit Sub
                 If Me.ComboBox5.Text = "تقرير مغلق" Then
                     ' Request status in drarador46.taa23 is 2 for a closed report, 3 for open for
                     ' maintenance and 4 for open for the client. It is written only after the
@@ -438,6 +441,7 @@ Partial Public Class Form213
                     Exit Sub
                 Else
                     updatee(bba)
+                    If Not saved_ok Then Exit Sub
                     If Me.ComboBox5.Text = "تقرير مغلق" Then
                         update_record1("drarador46", "taa23", "2", "taa01", Val(Me.TextBox5.Text.Trim))
                     ElseIf Me.ComboBox5.Text = "تقرير مفتوح صيانة" Then
