@@ -205,11 +205,15 @@ Partial Public Class Form213
         End Try
     End Sub
 
+    ' Set by saave and updatee once every row is written; the save button goes on only then.
+    Dim saved_ok As Boolean
+
     ''' <summary>
     ''' Saves a new report as one header row plus one row per checklist line, all sharing the same
     ''' taa01.
     ''' </summary>
     Sub saave()
+        saved_ok = False
         Try
             ' The new report number is the highest taa01 plus one. For example, if the top row is
             ' 41, the new number is 42. An empty table starts at 1.
@@ -245,13 +249,13 @@ Partial Public Class Form213
             "", "", "", "")
 
             Try
-                ' Only grid rows 0 through the current row are saved. With no current row, the
-                ' index falls back to 0.
-                du2 = DataGridView2.CurrentRow.Index
+                ' Every grid row is saved except the new-row placeholder.
+                du2 = DataGridView2.Rows.Count - 1
             Catch ex As Exception
                 du2 = 0
             End Try
             For v = 0 To du2
+                If DataGridView2.Rows(v).IsNewRow Then Continue For
 
                 ' A cell whose value is Nothing compares as False and is stored as 0.
                 If DataGridView2.Rows(v).Cells("Column2").Value = True Then
@@ -285,11 +289,12 @@ Partial Public Class Form213
                     "")
             Next
             Try
-                du1 = DataGridView1.CurrentRow.Index
+                du1 = DataGridView1.Rows.Count - 1
             Catch ex As Exception
                 du1 = 0
             End Try
             For m = 0 To du1
+                If DataGridView1.Rows(m).IsNewRow Then Continue For
 
                 If DataGridView1.Rows(m).Cells("Column11").Value = True Then
                     ch41 = 1
@@ -321,6 +326,7 @@ Partial Public Class Form213
                     "", "", "", "", "", "")
             Next
 
+            saved_ok = True
             MsgBox("تم اضافة التقرير بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
 
@@ -396,9 +402,9 @@ Partial Public Class Form213
 
         Catch ex As Exception
 
-            ' The error is shown here and not rethrown, so the caller carries on with its next
-            ' insert.
+            ' The error is shown here and rethrown, so the caller stops before its next insert.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4626")
+            Throw
 
         Finally
             oCmd.Connection.Close()
@@ -410,6 +416,7 @@ Partial Public Class Form213
     ''' again under the same number.
     ''' </summary>
     Sub updatee(t1 As Integer)
+        saved_ok = False
         Try
             ' The delete must run before the inserts, or the old header and checklist rows would
             ' remain alongside the new ones. Each step uses its own connection, with no
@@ -426,11 +433,12 @@ Partial Public Class Form213
             "", "", "", "")
 
             Try
-                du2 = DataGridView2.CurrentRow.Index
+                du2 = DataGridView2.Rows.Count - 1
             Catch ex As Exception
                 du2 = 0
             End Try
             For v = 0 To du2
+                If DataGridView2.Rows(v).IsNewRow Then Continue For
 
                 If DataGridView2.Rows(v).Cells("Column2").Value = True Then
                     ch35 = 1
@@ -462,11 +470,12 @@ Partial Public Class Form213
                     "")
             Next
             Try
-                du1 = DataGridView1.CurrentRow.Index
+                du1 = DataGridView1.Rows.Count - 1
             Catch ex As Exception
                 du1 = 0
             End Try
             For m = 0 To du1
+                If DataGridView1.Rows(m).IsNewRow Then Continue For
 
                 If DataGridView1.Rows(m).Cells("Column11").Value = True Then
                     ch41 = 1
@@ -497,6 +506,7 @@ Partial Public Class Form213
                     "", "", "", "", "", "")
             Next
 
+            saved_ok = True
             MsgBox("تم تعديل التقرير بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
         Catch ex As Exception
@@ -507,7 +517,7 @@ Partial Public Class Form213
     End Sub
 
     ''' <summary>
-    ''' Deletes every row of the table where column t1 equals t2. Errors are shown and not rethrown.
+    ''' Deletes every row of the table where column t1 equals t2. Errors are shown and rethrown.
     ''' </summary>
     Sub delet_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
 
@@ -530,6 +540,7 @@ Partial Public Class Form213
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4210")
+            Throw
 
         Finally
             oCmd.Connection.Close()
