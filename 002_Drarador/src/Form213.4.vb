@@ -58,6 +58,7 @@ Partial Public Class Form213
                 ' list.
                 dooo1 = "1"
                 TextBox6.Text = data_row7("taa07")
+                dooo1 = "0"
                 TextBox3.Text = data_row7("taa08")
                 TextBox4.Text = data_row7("taa09")
                 Label38.Text = data_row7("taa10")
@@ -121,6 +122,7 @@ Partial Public Class Form213
                 TextBox8.Text = data_row7("taa55")
                 TextBox9.Text = data_row7("taa56")
 
+                ComboBox5.Text = data_row7("taa47")
                 If data_row7("taa47") = "1" Then
                     ComboBox5.Text = "تقرير مغلق"
                 ElseIf data_row7("taa47") = "2" Then
@@ -129,7 +131,6 @@ Partial Public Class Form213
                     ComboBox5.Text = "تقرير مفتوح عميل"
                 End If
 
-                ComboBox5.Text = data_row7("taa47")
                 TextBox14.Text = data_row7("taa48")
 
                 ComboBox2.Text = data_row7("taa50")
