@@ -76,6 +76,7 @@ Partial Public Class Form213
                 TextBox6.Text = data_row3("taa06")
                 dooo1 = "1"
                 TextBox3.Text = data_row3("taa07")
+                dooo1 = "0"
                 Label38.Text = data_row3("taa21")
                 Label37.Text = data_row3("taa22")
 
@@ -141,6 +142,7 @@ Partial Public Class Form213
             End If
             ListView1.Visible = False
         Catch ex As Exception
+            dooo1 = "0"
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4220")
         End Try
 
@@ -285,8 +287,8 @@ Partial Public Class Form213
         Try
             ' TextBox3 is filled in code right after dooo1 is set to 1, so this check swallows
             ' that one change and resets the flag. Without it, opening a record would start a new
-            ' search and reshow the list. The flag stays 1 until this handler runs, so any later
-            ' edit to TextBox3 is skipped once.
+            ' search and reshow the list. The flag is cleared right after that assignment, so a
+            ' later edit to TextBox3 searches even when the assignment left the text unchanged.
             If dooo1 = "1" Then
                 dooo1 = "0"
                 Exit Sub
@@ -412,6 +414,7 @@ Partial Public Class Form213
                 TextBox6.Text = data_row3("taa06")
                 dooo1 = "1"
                 TextBox3.Text = data_row3("taa07")
+                dooo1 = "0"
                 Label38.Text = data_row3("taa21")
                 Label37.Text = data_row3("taa22")
 
