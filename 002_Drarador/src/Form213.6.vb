@@ -58,10 +58,10 @@ Partial Public Class Form213
                         ' The zero-padded year/month/day text makes string order match calendar
                         ' order, so the comparison below can be done on text.
                         ss = Format(DTP_date.Value, "yyyy/MM/dd")
-                        Label15.Text = data_row3.Item("taa27")
+                        Label15.Text = data_row4.Item("taa27")
                         ' The comparison is strict, so a taa27 equal to today's date shows as
                         ' expired.
-                        If ss < data_row3.Item("taa27") Then
+                        If ss < data_row4.Item("taa27") Then
                             Label19.Text = "عقد مفتوح"
                             Label19.ForeColor = Color.DarkGreen
                             Label15.ForeColor = Color.DarkGreen
