@@ -133,11 +133,6 @@ Public Class Form214
             DataGridView2.EndEdit()
 
             updatee(bba)
-
-
-
-            ' Rebuilds both grids from the table as it now stands.
-            lod_dg()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4207")
         End Try
@@ -197,6 +192,7 @@ Public Class Form214
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -207,16 +203,18 @@ Public Class Form214
             lap_datagridveiw1()
             lap_datagridveiw2()
             ' This empties the whole table, both lists, before the grids are written back. If the
-            ' delete fails, its message is shown and the inserts below still run.
+            ' delete fails, its message is shown and nothing below is inserted.
             delet_record1("libraa15")
 
-            ' Rows 0 to cr12 are written in grid order. The count of non-empty cells decides how
-            ' many leading rows are saved.
-            For h = 0 To cr12
+            ' Rows are written in grid order. Every row with a non-empty cell is saved and blank
+            ' rows are skipped.
+            For h = 0 To DataGridView2.Rows.Count - 1
+                If (CStr(DataGridView2.Rows(h).Cells("Column54").Value) = "") Then Continue For
                 insert_record001("libraa15", 1, DataGridView2.Rows(h).Cells("Column54").Value, user_name, "", "", "", "", "", "", "")
             Next
 
-            For k = 0 To cr11
+            For k = 0 To DataGridView1.Rows.Count - 1
+                If (CStr(DataGridView1.Rows(k).Cells("Column1").Value) = "") Then Continue For
 
                 ' The list-2 rows carry dtt1 in the third value and the user name in the fourth.
                 ' List-1 rows carry the user name third.
@@ -225,6 +223,10 @@ Public Class Form214
             Next
 
             MsgBox("تم حفظ الاختبارات الافتراضية بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
+
+            ' Rebuilds both grids from the table as it now stands. A failed save skips this, so
+            ' the grids keep what the user typed and can be saved again.
+            lod_dg()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4211")
         End Try
@@ -240,6 +242,7 @@ Public Class Form214
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4210")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
