@@ -269,55 +269,55 @@ Partial Public Class Form215
             ' Each choice fills both pickers. Text matching no case leaves them unchanged.
             Select Case ComboBox1.Text.Trim()
                 Case "الربع الاول"
-                    ' The strings carry no year, so CDate applies the current year and parses by
-                    ' the current culture. February always ends on the 28th here.
-                    DateTimePicker1.Value = CDate("01/01")
-                    DateTimePicker2.Value = CDate("03/31")
+                    ' The dates take the current year. February ends on its last day, the 29th in
+                    ' a leap year.
+                    DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 3, 31)
                 Case "الربع الثاني"
-                    DateTimePicker1.Value = CDate("04/01")
-                    DateTimePicker2.Value = CDate("06/30")
+                    DateTimePicker1.Value = New Date(Today.Year, 4, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 6, 30)
                 Case "الربع الثالث"
-                    DateTimePicker1.Value = CDate("07/01")
-                    DateTimePicker2.Value = CDate("09/30")
+                    DateTimePicker1.Value = New Date(Today.Year, 7, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 9, 30)
                 Case "الربع الرابع"
-                    DateTimePicker1.Value = CDate("10/01")
-                    DateTimePicker2.Value = CDate("12/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 10, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 12, 31)
                 Case "الشهر الاول"
-                    DateTimePicker1.Value = CDate("01/01")
-                    DateTimePicker2.Value = CDate("01/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 1, 31)
                 Case "الشهر الثاني"
-                    DateTimePicker1.Value = CDate("02/01")
-                    DateTimePicker2.Value = CDate("02/28")
+                    DateTimePicker1.Value = New Date(Today.Year, 2, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 2, Date.DaysInMonth(Today.Year, 2))
                 Case "الشهر الثالث"
-                    DateTimePicker1.Value = CDate("03/01")
-                    DateTimePicker2.Value = CDate("03/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 3, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 3, 31)
                 Case "الشهر الرابع"
-                    DateTimePicker1.Value = CDate("04/01")
-                    DateTimePicker2.Value = CDate("04/30")
+                    DateTimePicker1.Value = New Date(Today.Year, 4, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 4, 30)
                 Case "الشهر الخامس"
-                    DateTimePicker1.Value = CDate("05/01")
-                    DateTimePicker2.Value = CDate("05/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 5, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 5, 31)
                 Case "الشهر السادس"
-                    DateTimePicker1.Value = CDate("06/01")
-                    DateTimePicker2.Value = CDate("06/30")
+                    DateTimePicker1.Value = New Date(Today.Year, 6, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 6, 30)
                 Case "الشهر السابع"
-                    DateTimePicker1.Value = CDate("07/01")
-                    DateTimePicker2.Value = CDate("07/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 7, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 7, 31)
                 Case "الشهر الثامن"
-                    DateTimePicker1.Value = CDate("08/01")
-                    DateTimePicker2.Value = CDate("08/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 8, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 8, 31)
                 Case "الشهر التاسع"
-                    DateTimePicker1.Value = CDate("09/01")
-                    DateTimePicker2.Value = CDate("09/30")
+                    DateTimePicker1.Value = New Date(Today.Year, 9, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 9, 30)
                 Case "الشهر العاشر"
-                    DateTimePicker1.Value = CDate("10/01")
-                    DateTimePicker2.Value = CDate("10/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 10, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 10, 31)
                 Case "الشهر الحادي عشر"
-                    DateTimePicker1.Value = CDate("11/01")
-                    DateTimePicker2.Value = CDate("11/30")
+                    DateTimePicker1.Value = New Date(Today.Year, 11, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 11, 30)
                 Case "الشهر الثاني عشر"
-                    DateTimePicker1.Value = CDate("12/01")
-                    DateTimePicker2.Value = CDate("12/31")
+                    DateTimePicker1.Value = New Date(Today.Year, 12, 1)
+                    DateTimePicker2.Value = New Date(Today.Year, 12, 31)
             End Select
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4859")
