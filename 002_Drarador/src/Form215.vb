@@ -461,20 +461,24 @@ Partial Public Class Form215
                             If mb300 > 0 Then DataGridView1.Rows(kk).Cells("Column10").Value = mb300
                             If mb500 > 0 Then DataGridView1.Rows(kk).Cells("Column8").Value = mb500
 
+                            mb600 = mb600 + Val(data_row2.Item("bill15"))
+
                             If mb600 <= 0 Then
                                 hesab4 = mb600 * -1
                             Else
                                 hesab4 = mb600
                             End If
 
-                            mb600 = mb600 + Val(data_row2.Item("bill15"))
-
-                            DataGridView1.Rows(kk).Cells("Column11").Value = mb600
+                            DataGridView1.Rows(kk).Cells("Column11").Value = hesab4
 
                             'الحساب 
                             hesab = Val(data_row2.Item("msum")) + Val(data_row2.Item("bill15"))
-                            sppr1 = sppr1 + hesab
-                            DataGridView1.Rows(kk).Cells("Column15").Value = sppr1
+                            DataGridView1.Rows(kk).Cells("Column15").Value = Val(DataGridView1.Rows(kk).Cells("Column6").Value) _
+                            + Val(DataGridView1.Rows(kk).Cells("Column9").Value) _
+                            + Val(DataGridView1.Rows(kk).Cells("Column14").Value) _
+                            + Val(DataGridView1.Rows(kk).Cells("Column10").Value) _
+                            + Val(DataGridView1.Rows(kk).Cells("Column8").Value) _
+                            + Val(DataGridView1.Rows(kk).Cells("Column11").Value)
 
                             iiz100007 = iiz100007 + hesab
 
@@ -675,7 +679,7 @@ Partial Public Class Form215
                         DataGridView1.Rows(kk).Cells("Column3").Value = data_row2.Item("bkind") + " " + "مرتجع مشتريات"
                         backCredit = backCredit + Val(data_row2.Item("credit"))
 
-                        If backCredit > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = backCredit
+                        If Val(data_row2.Item("credit")) > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = Val(data_row2.Item("credit"))
 
                     End If
 
@@ -717,7 +721,7 @@ Partial Public Class Form215
                     iiz6 = iiz6 + mb106
                     iiz8 = iiz8 + mb107
 
-                    iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
+                    If data_row2.Item("bon22") <> "مرتجع مشتريات بنسبة اساسية" Then iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr
@@ -1217,7 +1221,7 @@ Partial Public Class Form215
                         DataGridView1.Rows(kk).Cells("Column3").Value = data_row2.Item("bkind") + " " + "مرتجع مشتريات"
                         backCredit = backCredit + Val(data_row2.Item("credit"))
 
-                        If backCredit > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = backCredit
+                        If Val(data_row2.Item("credit")) > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = Val(data_row2.Item("credit"))
 
                     End If
 
@@ -1252,7 +1256,7 @@ Partial Public Class Form215
                     iiz6 = iiz6 + mb106
                     iiz8 = iiz8 + mb107
 
-                    iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
+                    If data_row2.Item("bon22") <> "مرتجع مشتريات بنسبة اساسية" Then iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr
@@ -1737,7 +1741,7 @@ Partial Public Class Form215
                         DataGridView1.Rows(kk).Cells("Column3").Value = data_row2.Item("bkind") + " " + "مرتجع مشتريات"
                         backCredit = backCredit + Val(data_row2.Item("credit"))
 
-                        If backCredit > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = backCredit
+                        If Val(data_row2.Item("credit")) > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = Val(data_row2.Item("credit"))
 
                     End If
 
@@ -1772,7 +1776,7 @@ Partial Public Class Form215
                     iiz6 = iiz6 + mb106
                     iiz8 = iiz8 + mb107
 
-                    iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
+                    If data_row2.Item("bon22") <> "مرتجع مشتريات بنسبة اساسية" Then iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr
@@ -1901,7 +1905,7 @@ Partial Public Class Form215
 
                             DataGridView1.Rows(kk).Cells("Column11").Value = mb106
 
-                            DataGridView1.Rows(kk).Cells("Column15").Value = Val(data_row2.Item("msum")) + CDbl(mb106)
+                            DataGridView1.Rows(kk).Cells("Column15").Value = Val(DataGridView1.Rows(kk).Cells("Column15").Value) + Val(data_row2.Item("msum")) + Val(data_row2.Item("bill15"))
 
                             DataGridView1.Rows(kk).Cells("Column18").Value = data_row2.Item("bill7")
 
@@ -1988,6 +1992,8 @@ Partial Public Class Form215
                         iiz6 = iiz6 + mb106
 
                     End If
+
+                    iiz7 = iiz7 + Val(data_row2.Item("msum")) + Val(data_row2.Item("bill15"))
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr
@@ -2222,32 +2228,32 @@ Partial Public Class Form215
 
                         mb102 = mb102 + Val(data_row2.Item("debt"))
 
-                        If mb102 > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = mb102
+                        If mb102 > 0 Then DataGridView1.Rows(kk).Cells("Column9").Value = mb102
 
                     ElseIf data_row2.Item("bon22") = "استيرادات بحتساب عكسي" Then
 
                         mb104 = mb104 + Val(data_row2.Item("debt"))
 
-                        If mb104 > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = mb104
+                        If mb104 > 0 Then DataGridView1.Rows(kk).Cells("Column14").Value = mb104
 
                     ElseIf data_row2.Item("bon22") = "مشتريات بنسبة صفرية" Then
 
                         mb103 = mb104 + Val(data_row2.Item("debt"))
 
-                        If mb103 > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = mb103
+                        If mb103 > 0 Then DataGridView1.Rows(kk).Cells("Column10").Value = mb103
 
                     ElseIf data_row2.Item("bon22") = "مشتريات بنسبة معفاة" Then
 
                         mb105 = mb105 + Val(data_row2.Item("debt"))
 
-                        If mb105 > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = mb105
+                        If mb105 > 0 Then DataGridView1.Rows(kk).Cells("Column8").Value = mb105
 
                     ElseIf data_row2.Item("bon22") = "مرتجع مشتريات بنسبة اساسية" Then
 
                         DataGridView1.Rows(kk).Cells("Column3").Value = data_row2.Item("bkind") + " " + "مرتجع مشتريات"
                         backCredit = backCredit + Val(data_row2.Item("credit"))
 
-                        If backCredit > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = backCredit
+                        If Val(data_row2.Item("credit")) > 0 Then DataGridView1.Rows(kk).Cells("Column6").Value = Val(data_row2.Item("credit"))
 
                     End If
 
@@ -2271,6 +2277,7 @@ Partial Public Class Form215
 
                         DataGridView1.Rows(kk).Cells("Column11").Value = mb106
                         DataGridView1.Rows(kk).Cells("Column15").Value = Val(data_row2.Item("debt")) + CDbl(mb106)
+                        iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     End If
 
