@@ -174,6 +174,8 @@ Partial Public Class Form217
         End If
 
         If e.KeyChar = Chr(27) Then
+            ' The list is emptied first, so its Leave takes no suggestion.
+            ListBox2.Items.Clear()
             ListBox2.Visible = False
             TextBox7.Focus()
             TextBox7.SelectAll()
@@ -200,8 +202,7 @@ Partial Public Class Form217
         Try
             Dim st As String
 
-            ' Only sets the skip flag. The text is not changed here, so the next text change skips
-            ' its lookup.
+            ' Sets the skip flag so applying the chosen text does not run a new lookup.
             ado = "1"
 
             If ListBox2.Items.Count - 1 = "0" Then
@@ -209,6 +210,9 @@ Partial Public Class Form217
             Else
                 st = ListBox2.SelectedItem
             End If
+
+            If st IsNot Nothing Then TextBox2.Text = st
+            ado = "0"
 
             ListBox2.Visible = False
             TextBox7.Select()
@@ -332,6 +336,7 @@ Partial Public Class Form217
     End Sub
 
     Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
+        If DataGridView1.CurrentRow Is Nothing OrElse DataGridView1.CurrentRow.IsNewRow Then Exit Sub
         uu = DataGridView1.CurrentRow.Index
         DataGridView1.Rows.RemoveAt(uu)
         coloring_rows_DataGridView(DataGridView1)
