@@ -365,10 +365,11 @@ Partial Public Class Form217
                 ' This local r hides the form-level r.
                 Dim r As Integer
                 Try
-                    ' The row marked is the one above the current row. On row 0, r becomes -1,
-                    ' Rows(-1) throws, the outer Catch swallows it, and Button1_Click is not
-                    ' called. With no current row, r falls back to 0.
+                    ' The row marked is the one above the current row. With a single row Enter
+                    ' does not move, so an index of -1 takes row 0. With no current row, r falls
+                    ' back to 0.
                     r = CDbl(DataGridView2.CurrentRow.Index.ToString) - 1
+                    If r < 0 Then r = 0
 
                 Catch ex As Exception
                     r = 0
@@ -387,6 +388,7 @@ Partial Public Class Form217
                 Me.TextBox10.SelectionLength = 0
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
     End Sub
 
