@@ -58,13 +58,13 @@ Partial Public Class Form217
                     find9 = Modify_table(find9)
                     find9 = Modify_table(find9)
                     Call Delet_record90(find9, "bnumber", now_number_bill, "acunt7", "i26", "acunt11", data_row89("taa29")) ' acounts5
-                    ' Grid row ty is read for each old line, so the grid must have at least as
-                    ' many rows as there were stored lines.
+                    ' Grid row ty is read for each old line that the grid still has. Past the
+                    ' grid's last row, an empty code is looked up instead.
                     For ty = 0 To kk89
                         data_row89 = data_set89.Tables(0).Rows(ty)
                         query3 = "select * from treetable1 where mnumber = @code or trem10 = @code or trem11 = @code"
                         data_adapter3 = New SqlDataAdapter(query3, CSUD)
-                        data_adapter3.SelectCommand.Parameters.AddWithValue("@code", "" & DataGridView1.Rows(ty).Cells("Column1").Value)
+                        data_adapter3.SelectCommand.Parameters.AddWithValue("@code", "" & If(ty < DataGridView1.Rows.Count, DataGridView1.Rows(ty).Cells("Column1").Value, ""))
                         data_set3 = New DataSet
                         data_adapter3.Fill(data_set3)
                         kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -97,9 +97,9 @@ Partial Public Class Form217
                         data_set3 = New DataSet
                         data_adapter3.Fill(data_set3)
                         kk3 = data_set3.Tables(0).Rows.Count - 1
-                        ' As above, the unit factors and names are refreshed only on a single
-                        ' match. Otherwise the previous row's values are reused.
-                        If kk3 = 0 Then
+                        ' The unit factors and names are taken from the last matching row. With no
+                        ' match they are cleared, so the previous row's values are not reused.
+                        If kk3 >= 0 Then
                             data_row3 = data_set3.Tables(0).Rows(kk3)
                             m9 = data_row3("mchek")
                             name_bar = data_row3("mcom")
@@ -112,6 +112,22 @@ Partial Public Class Form217
                             sub3 = data_row3("sub2")
                             aaaaaa = data_row3("trem9")
                             uprice = Val(data_row3("trem35"))
+                        Else
+                            m9 = 0
+                            name_bar = ""
+                            sub1 = 0
+                            sub_2 = 0
+                            ckaa4 = ""
+                            ckaa5 = ""
+                            sub2 = 0
+                            ckaa6 = ""
+                            sub3 = 0
+                            aaaaaa = ""
+                            uprice = 0
+                            total5 = 0
+                            tt = 0
+                            per44 = 0
+                            ddd6 = 0
                         End If
                         Call Sppr(d, cr11)
                         ProgressBar1.Value = ppr
