@@ -226,9 +226,9 @@ marg00:
                             Else
                                 DataGridView1.Rows(ll).Cells("Column13").Value = data_row2("bill101")
                             End If
-                            ' Unlike the first-row branch, an empty bill100 here falls to Else and
-                            ' adds the full msum with no bill3 deduction.
-                            If data_row2("bill100") = "1" Then
+                            ' As in the first-row branch, an empty bill100 counts as cash, the
+                            ' same as "1".
+                            If data_row2("bill100") = "1" Or data_row2("bill100") = "" Then
                                 If bas738 = "2" Then
                                     icp += Val(data_row2("msum")) - Val(data_row2("bill3"))
                                     DataGridView1.Rows(ll).Cells("Column6").Value = icp
@@ -620,8 +620,12 @@ marg00:
                                 DataGridView1.Rows(ll).Cells("Column4").Value = data_row2("acount")
                                 DataGridView1.Rows(ll).Cells("Column5").Value = data_row2("declaration")
                                 DataGridView1.Rows(ll).Cells("Column13").Value = ""
-                                If data_row2("bill64") = "1" Then
-                                    rp += Val(data_row2("msum"))
+                                If data_row2("bill64") = "1" Or data_row2("bill64") = "" Then
+                                    If bas738 = "2" Then
+                                        rp += Val(data_row2("msum")) - Val(data_row2("bill3"))
+                                    Else
+                                        rp += Val(data_row2("msum"))
+                                    End If
                                     DataGridView1.Rows(ll).Cells("Column6").Value = rp
                                     bon3asdif += rp
                                 ElseIf data_row2("bill64") = "2" Then
@@ -748,7 +752,8 @@ marg00:
             ' still run.
             Try
                 cr11 = (DataGridView1.Rows.Count)
-                For i11 As Integer = 0 To cr11
+                For i11 As Integer = cr11 - 1 To 0 Step -1
+                    If DataGridView1.Rows(i11).IsNewRow Then Continue For
                     ' Rows without a date in Column1 are the blank rows left by a first row whose
                     ' bill45 was not "1". They are removed before sorting and totalling.
                     If DataGridView1.Rows(i11).Cells("Column1").Value = Nothing Or DataGridView1.Rows(i11).Cells("Column1").Value = "" Then
