@@ -298,6 +298,7 @@ Partial Public Class Form231
                         kk3 = data_set3.Tables(0).Rows.Count - 1
                         Dim somm As Decimal = 0
                         Dim coc As DataGridViewComboBoxCell
+                        Dim sel_row As DataRow = data_row11
                         ' Each component's grid row gets its own average cost (the mmed of the
                         ' last row of Get_t(taa04, 1), ordered by bdate and bnumber) and its units
                         ' from the last treetable1 row whose mname equals taa05. A component with
@@ -327,12 +328,12 @@ Partial Public Class Form231
                             data_set11 = New DataSet
                             data_adapter11.Fill(data_set11)
                             kk11 = data_set11.Tables(0).Rows.Count - 1
-                            Dim ut1 As String
-                            Dim ut2 As String
-                            Dim ut3 As String
-                            Dim ut4 As String
-                            Dim cnt1 As Decimal
-                            Dim cnt2 As Decimal
+                            Dim ut1 As String = ""
+                            Dim ut2 As String = ""
+                            Dim ut3 As String = ""
+                            Dim ut4 As String = ""
+                            Dim cnt1 As Decimal = 0
+                            Dim cnt2 As Decimal = 0
                             If kk11 >= 0 Then
                                 data_row11 = data_set11.Tables(0).Rows(kk11)
                                 coc.Dispose()
@@ -352,7 +353,8 @@ Partial Public Class Form231
                             ' multiplied by sub1, and if unite3, by sub2. For example, a cost of
                             ' 2.5 with sub1 = 12 gives 30 per second unit. If taa07 matches none
                             ' of the three, column 4 keeps its blank value.
-                            If ut4 = ut1 Then
+                            If kk11 < 0 Then
+                            ElseIf ut4 = ut1 Then
                                 DataGridView2.Item(4, jk).Value = CDbl(f1.ToString(countn))
                             ElseIf ut4 = ut2 Then
                                 DataGridView2.Item(4, jk).Value = Convert.ToDouble(f1 * cnt1)
@@ -363,6 +365,7 @@ Partial Public Class Form231
                             DataGridView2.Item(6, jk).Value = data_row3("taa09")
                             somm = somm + data_row3("taa09")
                         Next
+                        data_row11 = sel_row
                         ' This loop runs over every grid row, padding included. Blank cells read
                         ' as Val("") = 0, so only filled rows add cost × quantity. For example,
                         ' rows (30 × 2) and (5 × 4) give 80.
