@@ -129,7 +129,9 @@ Partial Public Class Form231
             picok = OpenFileDialog1.FileName
             pth3 = OpenFileDialog1.FileName
             ' Image.FromFile keeps the file open while the image is in use.
+            Dim oldImage As Image = PictureBox3.Image
             PictureBox3.Image = Image.FromFile(OpenFileDialog1.FileName)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' pth66 = 1 and picok record that a picture was chosen and where it is.
             pth66 = 1
         End If
@@ -334,6 +336,7 @@ Partial Public Class Form231
             TreeView1.SelectedNode = n
             TreeView1.SelectedNode.Expand()
             NFI = 1
+            Exit Sub
         Else : NFI = 0
         End If
         For Each node As TreeNode In n.Nodes
