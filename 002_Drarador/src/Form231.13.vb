@@ -121,8 +121,8 @@ Partial Public Class Form231
     Sub insert_record5(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As Integer, ByVal t7 As Integer, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As Integer, ByVal t14 As Integer, ByVal t15 As Integer, ByVal t16 As Integer, ByVal t17 As Integer, ByVal t18 As Integer, ByVal t19 As Integer, ByVal t20 As Integer, ByVal t21 As Integer, ByVal t22 As Decimal, ByVal t23 As Decimal, ByVal t24 As Decimal, ByVal t25 As Decimal, ByVal t26 As Decimal, ByVal t27 As Decimal, ByVal t28 As Decimal, ByVal t29 As Decimal, ByVal t30 As Decimal, ByVal t31 As Decimal, ByVal t32 As Decimal, ByVal t33 As Decimal, ByVal t34 As Decimal, ByVal t35 As Decimal, ByVal t36 As Decimal, ByVal t37 As Decimal, ByVal t38 As Decimal, ByVal t39 As Decimal, ByVal t40 As Integer, ByVal t41 As Integer, ByVal t42 As String, ByVal t43 As String, ByVal t44 As Decimal, ByVal t45 As String, ByVal t46 As String, ByVal t47 As String, ByVal t48 As String, ByVal t49 As String, ByVal t50 As String, ByVal t51 As String, ByVal t52 As String, ByVal t53 As String, ByVal t54 As String, ByVal t55 As String, ByVal t56 As String, ByVal t57 As String, ByVal t58 As String, ByVal t59 As String, ByVal t60 As String, ByVal t61 As String, ByVal t62 As String, ByVal t63 As String, ByVal t64 As String, ByVal t65 As String, ByVal t66 As String, ByVal t67 As String, ByVal t68 As String, ByVal t69 As String, ByVal t70 As String, ByVal t71 As String)
         oCmd = New SqlCommand()
         oCmd.Connection = New SqlConnection(CSUD)
-        ' Every value becomes a string with CStr, and the server converts it to the column type.
-        Dim values As String() = {t1, t2, t3, t4, t5, CStr(t6), CStr(t7), t8, t9, t10, t11, t12, CStr(t13), CStr(t14), CStr(t15), CStr(t16), CStr(t17), CStr(t18), CStr(t19), CStr(t20), CStr(t21), CStr(t22), CStr(t23), CStr(t24), CStr(t25), CStr(t26), CStr(t27), CStr(t28), CStr(t29), CStr(t30), CStr(t31), CStr(t32), CStr(t33), CStr(t34), CStr(t35), CStr(t36), CStr(t37), CStr(t38), CStr(t39), CStr(t40), CStr(t41), t42, t43, CStr(t44), t45, t46, t47, t48, t49, t50, t51, t52, t53, t54, t55, t56, t57, t58, t59, t60, t61, t62, t63, t64, t65, t66, t67, t68, t69, t70, t71}
+        ' Every value becomes a string (decimals in invariant format), and the server converts it to the column type.
+        Dim values As String() = {t1, t2, t3, t4, t5, CStr(t6), CStr(t7), t8, t9, t10, t11, t12, CStr(t13), CStr(t14), CStr(t15), CStr(t16), CStr(t17), CStr(t18), CStr(t19), CStr(t20), CStr(t21), DecStr(t22), DecStr(t23), DecStr(t24), DecStr(t25), DecStr(t26), DecStr(t27), DecStr(t28), DecStr(t29), DecStr(t30), DecStr(t31), DecStr(t32), DecStr(t33), DecStr(t34), DecStr(t35), DecStr(t36), DecStr(t37), DecStr(t38), DecStr(t39), CStr(t40), CStr(t41), t42, t43, DecStr(t44), t45, t46, t47, t48, t49, t50, t51, t52, t53, t54, t55, t56, t57, t58, t59, t60, t61, t62, t63, t64, t65, t66, t67, t68, t69, t70, t71}
         ' Only the values are parameters; table_name goes into the SQL text as given, so it has to
         ' be a valid table name.
         Dim str As String = "insert into " & table_name & " values ( @p1"
@@ -146,6 +146,10 @@ Partial Public Class Form231
             oCmd.Connection.Close()
         End Try
     End Sub
+
+    Private Function DecStr(ByVal d As Decimal) As String
+        Return d.ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
 
     ''' <summary>
     ''' Same positional insert as insert_record5, with ten string values.
