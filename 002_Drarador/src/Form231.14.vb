@@ -161,6 +161,7 @@ Partial Public Class Form231
                         ' The unit chosen follows the field that matched: mnumber selects unite1,
                         ' trem10 selects unite2 and trem11 selects unite3. Exact matches leave the
                         ' typed code in column 0.
+                        cell.Items.Clear()
                         cell.Items.Add(data_row1("unite1"))
                         cell.Items.Add(data_row1("unite2"))
                         cell.Items.Add(data_row1("unite3"))
@@ -202,6 +203,7 @@ Partial Public Class Form231
                         If kk1 = 0 Then
                             data_row1 = data_set1.Tables(0).Rows(kk1)
                             cell1.Dispose()
+                            cell1.Items.Clear()
                             cell1.Items.Add(data_row1("unite1"))
                             cell1.Items.Add(data_row1("unite2"))
                             cell1.Items.Add(data_row1("unite3"))
@@ -233,6 +235,7 @@ Partial Public Class Form231
                             If kk1 = 0 Then
                                 data_row1 = data_set1.Tables(0).Rows(kk1)
                                 cell2.Dispose()
+                                cell2.Items.Clear()
                                 cell2.Items.Add(data_row1("unite1"))
                                 cell2.Items.Add(data_row1("unite2"))
                                 cell2.Items.Add(data_row1("unite3"))
@@ -270,6 +273,7 @@ Partial Public Class Form231
                                     DataGridView2.Item(0, rrr).Value = data_row1("mnumber")
                                     DataGridView2.Item(1, rrr).Value = data_row1("mname")
                                     cell3.Dispose()
+                                    cell3.Items.Clear()
                                     cell3.Items.Add(data_row1("unite1"))
                                     cell3.Items.Add(data_row1("unite2"))
                                     cell3.Items.Add(data_row1("unite3"))
@@ -329,6 +333,7 @@ Partial Public Class Form231
                                             DataGridView2.Item(0, rrr).Value = data_row1("trem10")
                                             DataGridView2.Item(1, rrr).Value = data_row1("mname")
                                             cell4.Dispose()
+                                            cell4.Items.Clear()
                                             cell4.Items.Add(data_row1("unite1"))
                                             cell4.Items.Add(data_row1("unite2"))
                                             cell4.Items.Add(data_row1("unite3"))
@@ -378,6 +383,7 @@ Partial Public Class Form231
 
                                                     DataGridView2.Item(1, rrr).Value = data_row1("mname")
                                                     cell6.Dispose()
+                                                    cell6.Items.Clear()
                                                     cell6.Items.Add(data_row1("unite1"))
                                                     cell6.Items.Add(data_row1("unite2"))
                                                     cell6.Items.Add(data_row1("unite3"))
@@ -452,6 +458,7 @@ Partial Public Class Form231
                         DataGridView2.Item(0, rrr).Value = data_row1("mnumber")
                         DataGridView2.Item(1, rrr).Value = data_row1("mname")
                         cell5.Dispose()
+                        cell5.Items.Clear()
                         cell5.Items.Add(data_row1("unite1"))
                         cell5.Items.Add(data_row1("unite2"))
                         cell5.Items.Add(data_row1("unite3"))
@@ -483,6 +490,7 @@ Partial Public Class Form231
                             DataGridView2.Item(0, rrr).Value = data_row1("mnumber")
                             DataGridView2.Item(1, rrr).Value = data_row1("mname")
                             cell5.Dispose()
+                            cell5.Items.Clear()
                             cell5.Items.Add(data_row1("unite1"))
                             cell5.Items.Add(data_row1("unite2"))
                             cell5.Items.Add(data_row1("unite3"))
@@ -520,6 +528,7 @@ Partial Public Class Form231
                     End If
                 Else
                     ' An empty name opens the search panel with an empty search box.
+                    mow_data1_row = jam
                     DataGridView2.Enabled = False
                     GroupBox5.Visible = True
                     GroupBox5.BringToFront()
