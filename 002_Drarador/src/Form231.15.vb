@@ -181,9 +181,9 @@ Partial Public Class Form231
 
     Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs) Handles TextBox14.TextChanged
         Try
-            ' The If body is empty. The only effect is the Catch, which replaces text that isn't a
-            ' number with 1.
-            If (TextBox14.Text.Trim = "" Or TextBox14.Text.Trim < 0) Then
+            ' The If body is empty. The only effect is the Catch, which replaces non-empty text
+            ' that isn't a number with 1.
+            If (TextBox14.Text.Trim = "" OrElse TextBox14.Text.Trim < 0) Then
             End If
         Catch ex As Exception
             TextBox14.Text = 1
@@ -202,7 +202,7 @@ Partial Public Class Form231
 
     Private Sub TextBox15_TextChanged(sender As Object, e As EventArgs) Handles TextBox15.TextChanged
         Try
-            If (TextBox15.Text.Trim = "" Or TextBox15.Text.Trim < 0) Then
+            If (TextBox15.Text.Trim = "" OrElse TextBox15.Text.Trim < 0) Then
             End If
         Catch ex As Exception
             TextBox15.Text = 1
