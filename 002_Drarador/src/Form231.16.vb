@@ -140,8 +140,8 @@ Partial Public Class Form231
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2) 'عباره عن جدول وهمي استدعاء 
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            ' A taa02 is skipped only when it equals the row just before it, and the query sets no
-            ' order. Rows A, A, B, A give A, B, A. ComboBox11 and ComboBox12 get one entry per
+            ' A taa02 is skipped when ComboBox11 already holds it, whatever the row order. Rows
+            ' A, A, B, A give A, B. ComboBox11 and ComboBox12 get one entry per
             ' kept row, so their indexes stay paired.
             For s As Integer = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(s)
@@ -152,7 +152,7 @@ Partial Public Class Form231
                     m = d
                 Else
                     d = data_row2.Item("taa02")
-                    If d <> m Then
+                    If Not ComboBox11.Items.Contains(d) Then
                         ComboBox11.Items.Add(d)
                         ComboBox12.Items.Add(data_row2.Item("taa06"))
                         m = d
@@ -333,11 +333,15 @@ Partial Public Class Form231
                         ' The stream is left open because Image.FromStream needs its stream for
                         ' the whole life of the image.
                         Dim ms As New IO.MemoryStream(by)
+                        Dim oldImg As System.Drawing.Image = PictureBox3.Image
                         PictureBox3.Image = System.Drawing.Image.FromStream(ms)
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                     Else
                         Try
                             Dim yt As String = pp1 & "wph.jpg"
+                            Dim oldImg As System.Drawing.Image = PictureBox3.Image
                             PictureBox3.Image = System.Drawing.Image.FromFile(yt)
+                            If oldImg IsNot Nothing Then oldImg.Dispose()
                         Catch ex As Exception
 
                         End Try
