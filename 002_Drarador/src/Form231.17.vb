@@ -52,6 +52,8 @@ Partial Public Class Form231
                     ' "C:\data\items.xls" (17 chars) with SafeFileName "items.xls" (9 chars) gives
                     ' Substring(0, 17 - 9 - 1) = "C:\data".
                     naem62_3 = pthfile.Substring(0, pthfile.Length - tlha - 1)
+                Else
+                    Exit Sub
                 End If
             Catch ex As Exception
             End Try
@@ -84,12 +86,23 @@ Partial Public Class Form231
 
                 Xgmo = Exceldatarow11.Item("رمز المادة").ToString ' Get Name value from DB directly
 
-                If Exceldatarow11.Item("رمز المادة").ToString = "" Then
+                If Exceldatarow11.Item("رمز المادة").ToString.Trim = "" Then
                     ' Data row i4 sits on worksheet row i4 + 2 because row 1 is the header. For
                     ' example, i4 = 0 is reported as row 2, out of rowcountexcel + 2.
                     MsgBox("الرجاء التحقق من رمز المادة" & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2 & " " & "من" & " " & rowcountexcel + 2, vbInformation + vbMsgBoxRight, "تنبيه")
                     Exit Sub
                 End If
+
+                For i5 As Integer = 0 To i4 - 1
+                    If Exceldata11.Tables(0).Rows(i5).Item("رمز المادة").ToString.Trim = Exceldatarow11.Item("رمز المادة").ToString.Trim Then
+                        If close_lan = "1" Or close_lan = "3" Then
+                            MsgBox("الرجاء التحقق من رمز المادة لانه مستخدم" & " " & Exceldatarow11.Item("رمز المادة").ToString & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2, vbInformation + vbMsgBoxRight, "تنبيه")
+                        ElseIf close_lan = "2" Then
+                            MsgBox("Please check the Item number for it exists" & " " & Exceldatarow11.Item("رمز المادة").ToString & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2, vbInformation + vbMsgBoxRight, "تنبيه")
+                        End If
+                        Exit Sub
+                    End If
+                Next
 
                 Xegmal = Exceldatarow11.Item("اسم المادة").ToString ' Get Name value from DB directly
 
@@ -155,6 +168,10 @@ Partial Public Class Form231
                     ElseIf close_lan = "2" Then
                         MsgBox("Please check other goods account for the substance " & " " & Exceldatarow11.Item("اسم المادة").ToString, vbInformation + vbMsgBoxRight, "Warning")
                     End If
+                    Exit Sub
+                End If
+                If Exceldatarow11.Item("الحد الادنى").ToString.Trim <> "" AndAlso Not IsNumeric(Exceldatarow11.Item("الحد الادنى").ToString.Trim) Then
+                    MsgBox("الرجاء التحقق من الحد الادنى" & " " & Exceldatarow11.Item("رمز المادة").ToString, vbInformation + vbMsgBoxRight, "تنبيه")
                     Exit Sub
                 End If
 
@@ -368,7 +385,7 @@ Partial Public Class Form231
                         Counter_Sale = 0
                     End If
                     If Conversion_Factor = "" Or Conversion_Factor < "0" Then
-                        Conversion_Factor = 0
+                        Conversion_Factor = 1
                     End If
 
                 Catch ex As Exception
