@@ -71,9 +71,9 @@ Partial Public Class Form231
         coloring_rows_DataGridView(DataGridView5)
     End Sub
     Private Sub DataGridView5_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView5.RowsRemoved
-        ' Moves the cursor back one row so the next code goes straight after the remaining filled
-        ' rows.
-        row_bar_d5 -= 1
+        ' Moves the cursor back by the removed rows at or above it so the next code goes straight
+        ' after the remaining filled rows.
+        If e.RowIndex <= row_bar_d5 Then row_bar_d5 -= Math.Min(e.RowCount, row_bar_d5 - e.RowIndex + 1)
         AutoNumberDataGridRows2(DataGridView5)
         coloring_rows_DataGridView(DataGridView5)
     End Sub
