@@ -48,9 +48,11 @@ Partial Public Class Form212
                 ComboBox2.Items.Add(data_row13.Item("taa01"))
             Next
 
-            ' This needs at least one row in drarador026. With none, Items.Item(0) raises, and the
-            ' Catch reports it, so the steps after this line do not run.
-            ComboBox2.Text = CStr(ComboBox2.Items.Item(0))
+            ' The first group is selected when drarador026 has at least one row. With none, the
+            ' text is left empty and the steps after this line still run.
+            If ComboBox2.Items.Count > 0 Then
+                ComboBox2.Text = CStr(ComboBox2.Items.Item(0))
+            End If
 
 
             ComboBox1.Items.Clear()
