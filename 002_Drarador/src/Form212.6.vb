@@ -14,7 +14,7 @@ Partial Public Class Form212
         TextBox5.Text = ""
         CheckBox157.Checked = False
         ComboBox1.Text = ""
-        ComboBox2.Text = ComboBox2.Items(0)
+        If ComboBox2.Items.Count > 0 Then ComboBox2.Text = ComboBox2.Items(0)
 
         RadioButton3.Checked = True
 
