@@ -31,6 +31,7 @@ Partial Public Class Form213
                     TextBox6.Text = data_row3.Item("taa06")
                     dooo1 = "1"
                     TextBox3.Text = data_row3.Item("taa07")
+                    dooo1 = "0"
                     Label38.Text = data_row3.Item("taa21")
                     Label37.Text = data_row3.Item("taa22")
                     ' Only rows with taa24 = '1' count, and ordering by taa27 makes the last row,
