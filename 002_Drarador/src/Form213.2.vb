@@ -173,6 +173,7 @@ Partial Public Class Form213
                 Me.TextBox4.Text = data_row6("taa07")
                 dooo1 = "1"
                 Me.TextBox3.Text = data_row6("taa06")
+                dooo1 = "0"
                 If Val(data_row6("taa08")) <= 1 Then
                     Me.Label29.Text = "هاتف الصيانة"
                 ElseIf Val(data_row6("taa08")) = 2 Then
