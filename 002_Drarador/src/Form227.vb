@@ -227,56 +227,55 @@ Partial Public Class Form227
             ' re-evaluated below.
             Dim abc As String = ComboBox1.Text.Trim
             If abc = "الربع الاول" Then
-                ' Month/day strings are converted to a Date in the current year, so every period
-                ' lands in the current year.
-                DateTimePicker1.Value = "01/01"
-                DateTimePicker2.Value = "03/31"
+                ' The dates take the current year, whatever the culture's date order.
+                DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 3, 31)
             ElseIf abc = "الربع الثاني" Then
-                DateTimePicker1.Value = "04/01"
-                DateTimePicker2.Value = "06/30"
+                DateTimePicker1.Value = New Date(Today.Year, 4, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 6, 30)
             ElseIf abc = "الربع الثالث" Then
-                DateTimePicker1.Value = "07/01"
-                DateTimePicker2.Value = "09/30"
+                DateTimePicker1.Value = New Date(Today.Year, 7, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 9, 30)
             ElseIf abc = "الربع الرابع" Then
-                DateTimePicker1.Value = "10/01"
-                DateTimePicker2.Value = "12/31"
+                DateTimePicker1.Value = New Date(Today.Year, 10, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 12, 31)
             ElseIf abc = "الشهر الاول" Then
-                DateTimePicker1.Value = "01/01"
-                DateTimePicker2.Value = "01/31"
+                DateTimePicker1.Value = New Date(Today.Year, 1, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 1, 31)
             ElseIf abc = "الشهر الثاني" Then
-                DateTimePicker1.Value = "02/01"
+                DateTimePicker1.Value = New Date(Today.Year, 2, 1)
                 ' February ends on day 28 or 29 depending on the current year.
-                DateTimePicker2.Value = "02/" & Date.DaysInMonth(Now.Year, 2)
+                DateTimePicker2.Value = New Date(Today.Year, 2, Date.DaysInMonth(Today.Year, 2))
             ElseIf abc = "الشهر الثالث" Then
-                DateTimePicker1.Value = "03/01"
-                DateTimePicker2.Value = "03/31"
+                DateTimePicker1.Value = New Date(Today.Year, 3, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 3, 31)
             ElseIf abc = "الشهر الرابع" Then
-                DateTimePicker1.Value = "04/01"
-                DateTimePicker2.Value = "04/30"
+                DateTimePicker1.Value = New Date(Today.Year, 4, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 4, 30)
             ElseIf abc = "الشهر الخامس" Then
-                DateTimePicker1.Value = "05/01"
-                DateTimePicker2.Value = "05/31"
+                DateTimePicker1.Value = New Date(Today.Year, 5, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 5, 31)
             ElseIf abc = "الشهر السادس" Then
-                DateTimePicker1.Value = "06/01"
-                DateTimePicker2.Value = "06/30"
+                DateTimePicker1.Value = New Date(Today.Year, 6, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 6, 30)
             ElseIf abc = "الشهر السابع" Then
-                DateTimePicker1.Value = "07/01"
-                DateTimePicker2.Value = "07/31"
+                DateTimePicker1.Value = New Date(Today.Year, 7, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 7, 31)
             ElseIf abc = "الشهر الثامن" Then
-                DateTimePicker1.Value = "08/01"
-                DateTimePicker2.Value = "08/31"
+                DateTimePicker1.Value = New Date(Today.Year, 8, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 8, 31)
             ElseIf abc = "الشهر التاسع" Then
-                DateTimePicker1.Value = "09/01"
-                DateTimePicker2.Value = "09/30"
+                DateTimePicker1.Value = New Date(Today.Year, 9, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 9, 30)
             ElseIf abc = "الشهر العاشر" Then
-                DateTimePicker1.Value = "10/01"
-                DateTimePicker2.Value = "10/31"
+                DateTimePicker1.Value = New Date(Today.Year, 10, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 10, 31)
             ElseIf abc = "الشهر الحادي عشر" Then
-                DateTimePicker1.Value = "11/01"
-                DateTimePicker2.Value = "11/30"
+                DateTimePicker1.Value = New Date(Today.Year, 11, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 11, 30)
             ElseIf abc = "الشهر الثاني عشر" Then
-                DateTimePicker1.Value = "12/01"
-                DateTimePicker2.Value = "12/31"
+                DateTimePicker1.Value = New Date(Today.Year, 12, 1)
+                DateTimePicker2.Value = New Date(Today.Year, 12, 31)
             End If
             ' yyyy/MM/dd makes string order match date order, provided the bas thresholds use the
             ' same layout.
