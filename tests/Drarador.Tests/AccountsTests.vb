@@ -291,6 +291,65 @@ Public Class AccountsTests
         Assert.Empty(Rows("select * from basics where uname <> '" & shown & "' and bal_note = 'VoNote'"))
     End Sub
 
+    ' Users and permissions (Form212): the print right of the accounts view (uashowp, CheckBox106) is saved by an
+    ' edit and shown again from its own box, apart from the daily book's print right (udbookp, CheckBox118); the
+    ' edit took it from CheckBox118 and the load showed it there.
+    <Fact>
+    Public Sub TheAccountsPrintRightIsKeptApartFromTheDailyBook()
+        Dim f = program.MainForm()
+        Dim shown As Boolean
+        WithScreens(Sub(boxes)
+                        Dim u = CType(Opened("Form212", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1303")), Form212)
+                        u.ToolStripButton1.PerformClick()
+                        u.TextBox1.Text = "PmPrint" : u.TextBox2.Text = "4321" : u.TextBox3.Text = "4321"
+                        u.ToolStripButton2.PerformClick()
+                        Dim pick = Sub(name As String)
+                                       For Each i As ListViewItem In u.ListView1.Items
+                                           i.Selected = (i.SubItems(1).Text.Trim = name)
+                                       Next
+                                       Application.DoEvents()
+                                   End Sub
+                        pick("PmPrint")
+                        u.CheckBox106.Checked = True : u.CheckBox118.Checked = False
+                        u.ToolStripButton2.PerformClick()
+                        pick(ProgramFixture.User)
+                        u.CheckBox106.Checked = False
+                        pick("PmPrint")
+                        shown = u.CheckBox106.Checked
+                    End Sub)
+        Dim row = Rows("select * from user_gaid where uname = 'PmPrint'").Single()
+        Assert.Equal("1", CStr(row("uashowp")).Trim)
+        Assert.Equal("0", CStr(row("udbookp")).Trim)
+        Assert.True(shown)
+    End Sub
+
+    ' Users and permissions (Form212) in a company whose branches were all deleted (Form131): the screen still lists
+    ' the users, with no message (the load took the first item of the empty group list and stopped there).
+    <Fact>
+    Public Sub TheUsersAreListedWithNoBranch()
+        Dim f = program.MainForm()
+        Dim branches = Rows("select * from drarador026")
+        Dim listed As List(Of String) = Nothing
+        Dim texts As List(Of String) = Nothing
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from drarador026", cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Try
+            WithScreens(Sub(boxes)
+                            Dim u = CType(Opened("Form212", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1303")), Form212)
+                            listed = u.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text.Trim).ToList()
+                            texts = boxes.Texts.ToList()
+                        End Sub)
+        Finally
+            For Each b In branches
+                AddRow("drarador026", b.Table.Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName <> "serial").Select(Function(c) c.ColumnName & "=" & b(c).ToString()).ToArray())
+            Next
+        End Try
+        Assert.Contains(ProgramFixture.User, listed)
+        Assert.Empty(texts)
+    End Sub
+
     Private Shared Function Rows(sql As String) As List(Of DataRow)
         Dim ds As New DataSet
         Call New SqlDataAdapter(sql, CSUD).Fill(ds)
