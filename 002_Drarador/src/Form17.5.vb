@@ -83,7 +83,7 @@ Partial Public Class Form17
                         If ran7 = 0 And seq = 7 Then
                             insert_record2("tfirst", acount, 0, 0, 0, 0, 0, 0, bal, 0)
                         End If
-                        If ran7 = 0 And seq = 8 Then
+                        If ran8 = 0 And seq = 8 Then
                             insert_record2("tfirst", acount, 0, 0, 0, 0, 0, 0, 0, bal)
                         End If
                     End If
