@@ -10,7 +10,7 @@ Partial Public Class Form168
     ''' <summary>
     ''' Texts the report to the technician number in Label43, then, when CheckBox7 is checked, a
     ''' customer version to TextBox2 and to Label34. Each send writes a row to acc_num2 and a log
-    ''' row to acc_num12. Any exception ends the method with no message, so every later send and log
+    ''' row to acc_num12. Any exception ends the method with its message, so every later send and log
     ''' row is skipped.
     ''' </summary>
     Sub smms2()
@@ -70,12 +70,13 @@ Partial Public Class Form168
                 TextBox16.Text = "برنامج نجم للأنظمة" & dnt & "نشكر لك تعاملك" & dnt & TextBox3.Text.Trim & dnt & "رقم الاتصال:" & TextBox5.Text.Trim & dnt & "رقم تقرير الدعم الفني:" & ToolStripTextBox1.Text.Trim & dnt & "الحالة: " & ComboBox1.Text & dnt & TextBox7.Text.Trim & dnt & "للاستفسار الاتصال على" & dnt & "011 5550100"
 
                 ' Val drops a leading zero, so "0512345678" becomes "966512345678". The Syria
-                ' branch keeps TextBox2 as typed. For any other country telm keeps the previous
-                ' number.
+                ' branch keeps TextBox2 as typed, and so does any other country.
                 If Label44.Text = "السعودية" Then
                     telm = "966" & Val(TextBox2.Text.Trim)
                 ElseIf Label44.Text = "سوريا" Then
                     telm = "963" & TextBox2.Text.Trim
+                Else
+                    telm = TextBox2.Text.Trim
                 End If
 
                 hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
@@ -106,12 +107,14 @@ Partial Public Class Form168
 
                 ' The second customer number is texted only when it differs from the first, so the
                 ' same number is not sent twice. Only TextBox2 is trimmed before the comparison.
-                If TextBox2.Text.Trim <> Label34.Text Then
+                If TextBox2.Text.Trim <> Label34.Text AndAlso Label34.Text.Trim <> "" Then
 
                     If Label44.Text = "السعودية" Then
                         telm = "966" & Val(Label34.Text)
                     ElseIf Label44.Text = "سوريا" Then
                         telm = "963" & Val(Label34.Text)
+                    Else
+                        telm = Label34.Text.Trim
                     End If
 
                     hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
@@ -145,7 +148,7 @@ Partial Public Class Form168
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4205")
         End Try
     End Sub
 
@@ -200,6 +203,8 @@ Partial Public Class Form168
                     telm = "966" & Val(TextBox2.Text.Trim)
                 ElseIf Label44.Text = "سوريا" Then
                     telm = "963" & TextBox2.Text.Trim
+                Else
+                    telm = TextBox2.Text.Trim
                 End If
 
                 hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
@@ -227,11 +232,13 @@ Partial Public Class Form168
                 End If
 
                 Call Insert_record1_1(acc_num13, "1", miladi_date, telm, TextBox16.Text.Trim, l, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
-                If TextBox2.Text.Trim <> Label34.Text Then
+                If TextBox2.Text.Trim <> Label34.Text AndAlso Label34.Text.Trim <> "" Then
                     If Label44.Text = "السعودية" Then
                         telm = "966" & Val(Label34.Text)
                     ElseIf Label44.Text = "سوريا" Then
                         telm = "963" & Val(Label34.Text)
+                    Else
+                        telm = Label34.Text.Trim
                     End If
 
                     hexMessage = Conv_Uni_hex(TextBox16.Text.Trim)
@@ -264,7 +271,7 @@ Partial Public Class Form168
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4205")
         End Try
 
     End Sub
