@@ -180,6 +180,8 @@ Partial Public Class Form151
                 Else
                     If Label29.Text = "سوريا" Then
                         m1 = "963" & Val(TextBox7.Text.Trim)
+                    Else
+                        m1 = TextBox7.Text.Trim
                     End If
                 End If
 
@@ -215,7 +217,7 @@ Partial Public Class Form151
 
 
                 '============================================================
-                If TextBox7.Text.Trim <> Label9.Text Then
+                If TextBox7.Text.Trim <> Label9.Text AndAlso Label9.Text.Trim <> "" Then
 
 
                     '------------------------------رقم الهاتف
@@ -225,6 +227,8 @@ Partial Public Class Form151
                     Else
                         If Label29.Text = "سوريا" Then
                             m1 = "963" & Val(Label9.Text)
+                        Else
+                            m1 = Label9.Text.Trim
                         End If
                     End If
 
