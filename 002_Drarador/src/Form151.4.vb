@@ -134,6 +134,8 @@ Partial Public Class Form151
                 Else
                     If Label29.Text = "سوريا" Then
                         num1 = "963" & Val(TextBox7.Text.Trim)
+                    Else
+                        num1 = TextBox7.Text.Trim
                     End If
                 End If
 
@@ -161,12 +163,14 @@ Partial Public Class Form151
                 ' The second customer number gets its own copy only when its text differs from the
                 ' trimmed TextBox7. The comparison is textual, so "0501" and "501" count as
                 ' different numbers.
-                If TextBox7.Text.Trim <> Label9.Text Then
+                If TextBox7.Text.Trim <> Label9.Text AndAlso Label9.Text.Trim <> "" Then
                     If Label29.Text = "السعودية" Then
                         num1 = "966" & Val(Label9.Text)
                     Else
                         If Label29.Text = "سوريا" Then
                             num1 = "963" & Val(Label9.Text)
+                        Else
+                            num1 = Label9.Text.Trim
                         End If
                     End If
 
