@@ -131,6 +131,8 @@ Partial Public Class Form151
                     bd = "966" & Val(TextBox7.Text.Trim)
                 ElseIf Label29.Text = "سوريا" Then
                     bd = "963" & Val(TextBox7.Text.Trim)
+                Else
+                    bd = TextBox7.Text.Trim
                 End If
 
                 Dim tt1 As String
@@ -156,11 +158,13 @@ Partial Public Class Form151
                 Call Insert_record1_1(acc_num13, "1", miladi_date, bd, TextBox5.Text.Trim, datett, Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
                 ' A second copy goes to the Label9 number only when it differs from the typed one,
                 ' so the same number is not texted twice.
-                If TextBox7.Text.Trim <> Label9.Text Then
+                If TextBox7.Text.Trim <> Label9.Text AndAlso Label9.Text.Trim <> "" Then
                     If Label29.Text = "السعودية" Then
                         bd = "966" & Val(Label9.Text)
                     ElseIf Label29.Text = "سوريا" Then
                         bd = "963" & Val(Label9.Text)
+                    Else
+                        bd = Label9.Text.Trim
                     End If
 
 
