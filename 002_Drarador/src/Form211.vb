@@ -653,7 +653,7 @@ Public Class Form211
     ''' the customer when CheckBox1 is checked. Nothing happens unless bllance_sms is "1". Each send
     ''' is an HTTP GET made by pointing a new WebBrowser at the URL. The message travels in the
     ''' query string as hex from Conv_Uni_hex. Every send writes two records through
-    ''' Insert_record1_1. Exceptions are caught and dropped.
+    ''' Insert_record1_1. Exceptions are caught and shown.
     ''' </summary>
     Sub smms()
         Try
@@ -739,6 +739,8 @@ Public Class Form211
                     m_mobil_telp1 = "966" & Val(TextBox7.Text.Trim)
                 ElseIf Label29.Text = "سوريا" Then
                     m_mobil_telp1 = "963" & TextBox7.Text.Trim
+                Else
+                    m_mobil_telp1 = TextBox7.Text.Trim
                 End If
                 strp4 = Conv_Uni_hex(TextBox5.Text.Trim)
                 strp5 = "http://brazilboxtech.com/api/send.aspx?" _
@@ -760,11 +762,13 @@ Public Class Form211
                 ' The contract's main mobile (Label9, from the taa24 = '1' row) gets a copy only
                 ' when it differs from the caller's number. This way one phone never receives the
                 ' same notice twice.
-                If TextBox7.Text.Trim <> Label9.Text Then
+                If TextBox7.Text.Trim <> Label9.Text AndAlso Label9.Text.Trim <> "" Then
                     If Label29.Text = "السعودية" Then
                         m_mobil_telp1 = "966" & Val(Label9.Text)
                     ElseIf Label29.Text = "سوريا" Then
                         m_mobil_telp1 = "963" & Val(Label9.Text)
+                    Else
+                        m_mobil_telp1 = Label9.Text.Trim
                     End If
                     strp4 = Conv_Uni_hex(TextBox5.Text.Trim)
                     strp5 = "http://brazilboxtech.com/api/send.aspx?" _
@@ -786,7 +790,7 @@ Public Class Form211
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4205")
         End Try
     End Sub
 
