@@ -50,6 +50,27 @@ Public Class LayoutTests
                     End Sub)
     End Sub
 
+    ' The support report's customer address (Label15, which a loaded report takes from taa11) is what taa11 stores
+    ' (it stored the "caller" caption of Label1).
+    <Fact>
+    Public Sub ASupportReportStoresTheCustomersAddress()
+        Dim f = program.MainForm()
+        Const tech = "B22 فني الدعم"
+        WithScreens(Sub(boxes)
+                        If Rows("select * from employee where nan = N'" & tech & "'").Count = 0 Then AddTechnician(tech)
+                        Dim board = CType(Opened("Form152", Sub() ProgramFixture.ClickMenu(f, "ButtonItem117")), Form152)
+                        Dim report = CType(Opened("Form168", Sub() board.BubbleButton4.PerformClick()), Form168)
+                        report.ToolStripButton1.PerformClick()
+                        report.ComboBox3.SelectedItem = tech
+                        report.TextBox1.Text = "B22 address caller"
+                        report.Label15.Text = "B22 address street"
+                        report.ComboBox1.SelectedItem = "تقرير مفتوح عميل"
+                        report.ToolStripButton2.PerformClick()
+                        Application.DoEvents()
+                        Assert.Equal({"B22 address street"}, Rows("select * from drarador34 where taa05 = 'B22 address caller'").Select(Function(r) CStr(r("taa11"))).ToArray())
+                    End Sub)
+    End Sub
+
     ' Vouchers > journal entry (Form120): an account typed by its number is looked up (name, account) and the saved
     ' voucher comes back (last voucher) with each line in its columns.
     <Fact>
