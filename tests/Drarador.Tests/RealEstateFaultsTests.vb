@@ -257,6 +257,19 @@ Public Class RealEstateFaultsTests
                     End Sub)
     End Sub
 
+    ' A maintenance card of one month from 31 January ends on the last day of February (it showed the 30th).
+    <Fact>
+    Public Sub AOneMonthCardFromTheLastOfJanuaryEndsInFebruary()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim s = CType(Opened("Form152", Sub() ProgramFixture.ClickMenu(f, "ButtonItem117")), Form152)
+                        Dim c = CType(Opened("Form171", Sub() s.BubbleButton3.PerformClick()), Form171)
+                        c.DomainUpDown2.Text = "01"
+                        c.DateTimePicker1.Value = New Date(2025, 1, 31)
+                        Assert.Equal(Format(New Date(2025, 2, 28), "yyyy/MM/dd"), c.Label13.Text)
+                    End Sub)
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
