@@ -688,7 +688,7 @@ Partial Public Class Form176
 
                         price_unit = DataGridView1.Rows(i).Cells("Column7").Value / sub1
 
-                        total_after_unit_care = DataGridView1.Rows(i).Cells("Column9").Value / sub1
+                        total_after_unit_care = DataGridView1.Rows(i).Cells("Column9").Value
                         total_befor_unit_care = (net_1) * sub1
                         prof = (total_after_unit_care - total_befor_unit_care) * DataGridView1.Rows(i).Cells("Column3").Value
                         prof1 = prof1 + prof
@@ -709,7 +709,7 @@ Partial Public Class Form176
 
                         price_unit = DataGridView1.Rows(i).Cells("Column7").Value / sub2
 
-                        total_after_unit_care = DataGridView1.Rows(i).Cells("Column9").Value / sub2
+                        total_after_unit_care = DataGridView1.Rows(i).Cells("Column9").Value
                         total_befor_unit_care = (net_1) * sub2
                         prof = (total_after_unit_care - total_befor_unit_care) * DataGridView1.Rows(i).Cells("Column3").Value
                         prof1 = prof1 + prof
@@ -737,6 +737,8 @@ Partial Public Class Form176
                     net2 = total4 - net_orginl_kk
 
                     net2 = CDbl(net2.ToString(counts4))
+
+                    price_unit2 = total_befor_unit_care
 
                     If RadioButton1.Checked = True Then
                         n23 = 0
