@@ -16,6 +16,7 @@ Partial Public Class Form176
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImage As Image = PictureBox1.Image
 
             ' kk is Rows.Count - 1, so the stored photo is used only when exactly one row matches.
             ' With no match or several matches the default wph.jpg under pp1 is shown.
@@ -26,6 +27,7 @@ Partial Public Class Form176
             Else
                 PictureBox1.Image = Image.FromFile(pp1 + "wph.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' Re-encodes the image in its own RawFormat, so the bytes inserted match what
             ' PictureBox1 displays, including the wph.jpg fallback.
             Dim Str As New System.IO.MemoryStream
@@ -37,9 +39,12 @@ Partial Public Class Form176
             Dim ShortStr As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim ShortCmd As New SqlCommand(ShortStr, Sql)
             ShortCmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = ByteImage
-            Sql.Open()
-            ShortCmd.ExecuteNonQuery()
-            Sql.Close()
+            Try
+                Sql.Open()
+                ShortCmd.ExecuteNonQuery()
+            Finally
+                Sql.Close()
+            End Try
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة مرتجع مبيعات الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Nimbus Apps - R1063")
@@ -254,11 +259,11 @@ Partial Public Class Form176
     End Sub
     Private Sub DataGridView1_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged
         Try
-            Dim xcol As Integer
+            Dim xcol As Integer = DataGridView1.CurrentCell.ColumnIndex
             Dim xrow As Integer
             Dim xwar1 As String
             Dim xbar As String
-            If xcol = 11 Then
+            If xcol = 6 Then
                 DataGridView1.EndEdit()
                 xcol = DataGridView1.CurrentCell.ColumnIndex
                 xrow = DataGridView1.CurrentRow.Index.ToString
