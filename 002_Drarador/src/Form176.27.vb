@@ -11,10 +11,12 @@ Partial Public Class Form176
     ''' Exit Sub paths.
     ''' </summary>
     Private Sub Process3_Exited(sender As Object, e As EventArgs) Handles Process3.Exited
+        Dim loadStarted As Boolean = False
         Try
             ' The load runs only while dao is "0". dao is set to "1" while fields are filled and
             ' focus moves, and back to "0" at the end.
             If dao = "0" Then
+                loadStarted = True
 
                 Me.Cursor = Cursors.WaitCursor
 
@@ -487,6 +489,7 @@ Partial Public Class Form176
             ' Any error in the load is shown in a message box, and the rest of the load is
             ' skipped.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2561")
+            If loadStarted Then dao = "0"
 
         Finally
 
