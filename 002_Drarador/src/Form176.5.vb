@@ -43,8 +43,11 @@ Partial Public Class Form176
             oCmd20.Parameters.AddWithValue("@taa02", If(wname12, ""))
             oCmd20.Parameters.AddWithValue("@taa03", If(wname13, ""))
             cn12100.Open()
-            oCmd20.ExecuteNonQuery()
-            cn12100.Close()
+            Try
+                oCmd20.ExecuteNonQuery()
+            Finally
+                cn12100.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, 48, "DorroRio - A5353")
             Exit Sub
