@@ -9,7 +9,8 @@ Imports System.Reflection
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item. The industrial sales
 ' invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's (Form143) line in a second
-' unit, and an order's remaining amount typed with the divisor discount.
+' unit, and an order's remaining amount typed with the divisor discount. A sales return's (Form176) line profit in a
+' second unit and its net with VAT.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -350,6 +351,37 @@ Public Class SalesFaultsTests
         Assert.Equal(price, Val(saved.Single()("profit")))
     End Sub
 
+    ' A sales return (Form176) of a line in the second unit (a box of 12) stores the line's profit per box, as the order
+    ' does: with no cost yet the whole price. The price was divided by the unit's 12 while the cost was multiplied.
+    <Fact>
+    Public Sub AReturnLineInTheSecondUnitStoresItsProfit()
+        UnitItem("B34W", "قلم علبة ب34", "قطعة", "علبة", "B34X", "12")
+        Dim ret = SalesReturn()
+        Dim g = Ctl(Of DataGridView)(ret, "DataGridView1")
+        Line(ret, "B34X", "1")
+        Assert.Equal("علبة", g.Rows(0).Cells("Column4").Value & "")
+        Dim price = Val(g.Rows(0).Cells("Column9").Value)
+        Assert.True(price > 0, "no price: " & String.Join(" // ", boxes.Texts))
+        Tool(ret, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        Dim saved = Rows("select * from bill3 where amo1 = @p0", "B34X")
+        Assert.True(saved.Count = 1, saved.Count & " rows: " & String.Join(" // ", boxes.Texts))
+        Assert.Equal(price, Val(saved.Single()("profit")))
+    End Sub
+
+    ' A VAT sales return (Form176) with no sale type (ComboBox21 emptied): its net with VAT (TextBox41) is the net
+    ' (Label26) plus the VAT of the same count (Label25); it took the VAT label of the count before.
+    <Fact>
+    Public Sub AReturnsNetWithVatTakesItsOwnVat()
+        bas653 = "1"
+        Dim ret = SalesReturn()
+        Ctl(Of ComboBox)(ret, "ComboBox21").Text = ""
+        Line(ret, "B34S", "2")
+        Dim vat = Val(Ctl(Of Label)(ret, "Label25").Text)
+        Assert.True(vat > 0, "no VAT: " & String.Join(" // ", boxes.Texts))
+        Assert.Equal(Val(Ctl(Of Label)(ret, "Label26").Text) + vat, Val(Ctl(Of TextBox)(ret, "TextBox41").Text))
+    End Sub
+
     ' An order (Form143) with the divisor discount (RadioButton4, TextBox18 2) and the remaining amount typed (TextBox17):
     ' the paid box (TextBox6) takes what is left after the discount and the remaining stays as typed. The paid box's
     ' handler wrote the remaining back without the discount, and the two handlers fed each other until the stack ran out.
@@ -443,6 +475,15 @@ Public Class SalesFaultsTests
         Dim inv = Open(If(vat = "1", "Form103", "Form263"), Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
         Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
         Return inv
+    End Function
+
+    ' The sales return opened from its menu, its return, discount, transport and cash-box accounts (bas410 to bas413)
+    ' linked as the invoice options save them.
+    Private Function SalesReturn() As Form
+        bas410 = Acc("3401") : bas411 = Acc("3401") : bas412 = Acc("3401") : bas413 = Acc("3404")
+        Dim ret = Open("Form176", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0403"))
+        Assert.True(ret IsNot Nothing AndAlso Not ret.IsDisposed, "the return closed: " & String.Join(" // ", boxes.Texts))
+        Return ret
     End Function
 
     ' Types the item's code and the quantity into the invoice grid's row, as a user does.
