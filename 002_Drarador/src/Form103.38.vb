@@ -696,7 +696,9 @@ Partial Public Class Form103
 
             ' trea1 values 0 to 9 map to the same ten price levels in the Arabic and English
             ' lists. Any other value leaves ComboBox6 unchanged.
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 If data_row22("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
                 ElseIf data_row22("trea1") = "1" Then
@@ -742,8 +744,8 @@ Partial Public Class Form103
                 End If
             End If
 
-            ToolStripComboBox3.Text = data_row22("trea14")
-            TextBox4.Text = data_row22("trea17")
+            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22("trea14")
+            If kk22 = "0" Then TextBox4.Text = data_row22("trea17")
             ListBox2.Visible = False
             ' Moves the cursor on to the next entry field once the customer is filled in.
             TextBox7.Focus()
@@ -852,7 +854,9 @@ Partial Public Class Form103
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             ' hoo1 is "0" while ComboBox6 is being set from the account and "1" once that is done.
             hoo1 = "0"
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 If data_row22("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
                 ElseIf data_row22("trea1") = "1" Then
@@ -3754,7 +3758,7 @@ Partial Public Class Form103
 
                                 unit_1 = Val(DataGridView1.Rows(ron - 1).Cells("Column10").Value) / Val(DataGridView1.Rows(ron - 1).Cells("Column3").Value)
                                 unit_1 = unit_1.ToString(countn)
-                                DataGridView1.Rows(ron - 1).Cells("Column10").Value = unit_1
+                                DataGridView1.Rows(ron - 1).Cells("Column9").Value = unit_1
                                 If Val(DataGridView1.Rows(ron - 1).Cells("Column8").Value) > 0 Then
 
                                     Dim p_1 As Decimal
@@ -4059,6 +4063,8 @@ Partial Public Class Form103
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
 
 
@@ -4220,6 +4226,8 @@ Partial Public Class Form103
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
 
 
@@ -4345,6 +4353,8 @@ Partial Public Class Form103
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -4510,6 +4520,8 @@ Partial Public Class Form103
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -4677,6 +4689,8 @@ Partial Public Class Form103
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -4858,6 +4872,8 @@ Partial Public Class Form103
                                                                 v1per1 = "1.0" & Pvat
                                                             ElseIf Pvat.Length = 2 Then
                                                                 v1per1 = "1." & Pvat
+                                                            Else
+                                                                v1per1 = 1 + Val(Pvat) / 100
                                                             End If
 
 
@@ -5002,6 +5018,8 @@ Partial Public Class Form103
                                                                     v1per1 = "1.0" & Pvat
                                                                 ElseIf Pvat.Length = 2 Then
                                                                     v1per1 = "1." & Pvat
+                                                                Else
+                                                                    v1per1 = 1 + Val(Pvat) / 100
                                                                 End If
 
 
@@ -5192,6 +5210,8 @@ Partial Public Class Form103
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -5376,6 +5396,8 @@ Partial Public Class Form103
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
 
 
@@ -5577,9 +5599,10 @@ Partial Public Class Form103
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
+            Dim exp_table As DataTable = data_set3.Tables(0)
 
             For i = 0 To kk3
-                data_row3 = data_set3.Tables(0).Rows(i)
+                data_row3 = exp_table.Rows(i)
                 If i = 0 Then
                     r1_n1 = data_row3("v_end")
                     ' Example: date A with a_in 5 and a_out 5 nets 0 and is passed over. Date B
@@ -5630,7 +5653,7 @@ Partial Public Class Form103
             kk3 = data_set3.Tables(0).Rows.Count - 1
             Dim a_in As Decimal = "0"
             Dim a_out As Decimal = "0"
-            For i = 0 To kk3
+            For i As Integer = 0 To kk3
                 data_row3 = data_set3.Tables(0).Rows(i)
                 a_in += data_row3("a_in")
                 a_out += data_row3("a_out")
