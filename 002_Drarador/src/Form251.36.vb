@@ -49,14 +49,16 @@ Partial Public Class Form251
                     ' split into net and gross.
                     If bas191 = "1" Then
                         ' Builds the divisor from Pvat as text: "5" gives 1.05 and "15" gives
-                        ' 1.15. A Pvat of three or more characters leaves v1per1 at its previous
-                        ' value.
+                        ' 1.15. A Pvat of three or more characters, such as 2.5, gives 1 plus the
+                        ' rate divided by 100.
                         If Pvat = "0" Then
                             v1per1 = 1
                         ElseIf Pvat.Length = 1 Then
                             v1per1 = "1.0" & Pvat
                         ElseIf Pvat.Length = 2 Then
                             v1per1 = "1." & Pvat
+                        Else
+                            v1per1 = 1 + Val(Pvat) / 100
                         End If
                         ' Example: d_price 115 with Pvat "15" gives 115 / 1.15 = 100, stored as
                         ' the net price in Column7, with 115 kept in Column44.
@@ -2834,7 +2836,7 @@ Partial Public Class Form251
 
                                 unit_1 = Val(DataGridView1.Rows(ron - 1).Cells("Column10").Value) / Val(DataGridView1.Rows(ron - 1).Cells("Column3").Value)
                                 unit_1 = unit_1.ToString(countn)
-                                DataGridView1.Rows(ron - 1).Cells("Column10").Value = unit_1
+                                DataGridView1.Rows(ron - 1).Cells("Column9").Value = unit_1
                                 If Val(DataGridView1.Rows(ron - 1).Cells("Column8").Value) > 0 Then
 
                                     Dim p_1 As Decimal
@@ -3139,6 +3141,8 @@ Partial Public Class Form251
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
 
 
@@ -3300,6 +3304,8 @@ Partial Public Class Form251
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
 
 
@@ -3425,6 +3431,8 @@ Partial Public Class Form251
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -3590,6 +3598,8 @@ Partial Public Class Form251
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -3757,6 +3767,8 @@ Partial Public Class Form251
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -3938,6 +3950,8 @@ Partial Public Class Form251
                                                                 v1per1 = "1.0" & Pvat
                                                             ElseIf Pvat.Length = 2 Then
                                                                 v1per1 = "1." & Pvat
+                                                            Else
+                                                                v1per1 = 1 + Val(Pvat) / 100
                                                             End If
 
 
@@ -4082,6 +4096,8 @@ Partial Public Class Form251
                                                                     v1per1 = "1.0" & Pvat
                                                                 ElseIf Pvat.Length = 2 Then
                                                                     v1per1 = "1." & Pvat
+                                                                Else
+                                                                    v1per1 = 1 + Val(Pvat) / 100
                                                                 End If
 
 
@@ -4272,6 +4288,8 @@ Partial Public Class Form251
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -4456,6 +4474,8 @@ Partial Public Class Form251
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
 
 
