@@ -48,11 +48,13 @@ Partial Public Class Form263
                         Else
                             ' Pvat is a whole-number rate turned into a multiplier as text: "5"
                             ' gives "1.05" and "15" gives "1.15". A rate of three or more
-                            ' characters leaves v1per1 at its previous value.
+                            ' characters, such as 2.5, gives 1 plus the rate divided by 100.
                             If Pvat.Length = 1 Then
                                 v1per1 = "1.0" & Pvat
                             ElseIf Pvat.Length = 2 Then
                                 v1per1 = "1." & Pvat
+                            Else
+                                v1per1 = 1 + Val(Pvat) / 100
                             End If
                         End If
                         ' Here d_price includes VAT, so the net price is backed out. For example,
@@ -3125,7 +3127,7 @@ Partial Public Class Form263
 
                                 unit_1 = Val(DataGridView1.Rows(ron - 1).Cells("Column10").Value) / Val(DataGridView1.Rows(ron - 1).Cells("Column3").Value)
                                 unit_1 = unit_1.ToString(countn)
-                                DataGridView1.Rows(ron - 1).Cells("Column10").Value = unit_1
+                                DataGridView1.Rows(ron - 1).Cells("Column9").Value = unit_1
                                 If Val(DataGridView1.Rows(ron - 1).Cells("Column8").Value) > 0 Then
 
                                     Dim p_1 As Decimal
@@ -3430,6 +3432,8 @@ Partial Public Class Form263
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
 
 
@@ -3591,6 +3595,8 @@ Partial Public Class Form263
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
 
 
@@ -3716,6 +3722,8 @@ Partial Public Class Form263
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -3881,6 +3889,8 @@ Partial Public Class Form263
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -4048,6 +4058,8 @@ Partial Public Class Form263
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -4229,6 +4241,8 @@ Partial Public Class Form263
                                                                 v1per1 = "1.0" & Pvat
                                                             ElseIf Pvat.Length = 2 Then
                                                                 v1per1 = "1." & Pvat
+                                                            Else
+                                                                v1per1 = 1 + Val(Pvat) / 100
                                                             End If
 
 
@@ -4373,6 +4387,8 @@ Partial Public Class Form263
                                                                     v1per1 = "1.0" & Pvat
                                                                 ElseIf Pvat.Length = 2 Then
                                                                     v1per1 = "1." & Pvat
+                                                                Else
+                                                                    v1per1 = 1 + Val(Pvat) / 100
                                                                 End If
 
 
@@ -4563,6 +4579,8 @@ Partial Public Class Form263
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -4747,6 +4765,8 @@ Partial Public Class Form263
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
 
 
