@@ -1774,8 +1774,8 @@ Partial Public Class Form251
                                 End If
                             End If
                         ElseIf mycol = 27 Then
-                            ' Column 27 prints when bas136 is "0" or close_lan is "2".
-                            If bas136 = "0" Or close_lan = "2" Then
+                            ' Column 27 prints when bas136 is "0" and close_lan is "2", where column 26 does not.
+                            If bas136 = "0" And close_lan = "2" Then
                                 If ds_tag197 = "1" Then
                                     e.Graphics.DrawString(n, newFont197, Brushes.Black, New RectangleF(ds_X197 - 3, s1_row, ds_L197, t1), sf197)
                                 End If
