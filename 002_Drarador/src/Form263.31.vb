@@ -1758,7 +1758,7 @@ Partial Public Class Form263
                             End If
 
                         ElseIf c = 27 Then
-                            If bas136 = "0" Or close_lan = "2" Then
+                            If bas136 = "0" And close_lan = "2" Then
                                 If taa197 = "1" Then
                                     e.Graphics.DrawString(Drawstring, font132, Brushes.Black, New RectangleF(taa199 - 3, font_length, taa198, font_acc), drawFormat132)
                                 End If
