@@ -1866,7 +1866,7 @@ Partial Public Class form253
                             End If
 
                         ElseIf J = 27 Then
-                            If bas136 = "0" Or close_lan = "2" Then
+                            If bas136 = "0" And close_lan = "2" Then
                                 If taa148 = "1" Then
                                     e.Graphics.DrawString(p, print_tax180, Brushes.Black, New RectangleF(taa150 - 3, s, taa149, Convert.ToSingle(t)), center_tax180)
                                 End If
