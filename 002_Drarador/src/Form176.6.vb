@@ -541,6 +541,8 @@ Partial Public Class Form176
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
 
 
@@ -702,6 +704,8 @@ Partial Public Class Form176
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
 
 
@@ -827,6 +831,8 @@ Partial Public Class Form176
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -992,6 +998,8 @@ Partial Public Class Form176
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -1159,6 +1167,8 @@ Partial Public Class Form176
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
 
 
@@ -1340,6 +1350,8 @@ Partial Public Class Form176
                                                                 v1per1 = "1.0" & Pvat
                                                             ElseIf Pvat.Length = 2 Then
                                                                 v1per1 = "1." & Pvat
+                                                            Else
+                                                                v1per1 = 1 + Val(Pvat) / 100
                                                             End If
 
 
@@ -1484,6 +1496,8 @@ Partial Public Class Form176
                                                                     v1per1 = "1.0" & Pvat
                                                                 ElseIf Pvat.Length = 2 Then
                                                                     v1per1 = "1." & Pvat
+                                                                Else
+                                                                    v1per1 = 1 + Val(Pvat) / 100
                                                                 End If
 
 
@@ -1674,6 +1688,8 @@ Partial Public Class Form176
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
 
 
@@ -1858,6 +1874,8 @@ Partial Public Class Form176
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
 
 
