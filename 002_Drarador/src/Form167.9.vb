@@ -120,13 +120,15 @@ Partial Public Class Form167
                                 If bas191 = "1" Then
                                     If Pvat = "0" Then
                                         ' Pvat "5" gives a divisor of "1.05" and "15" gives
-                                        ' "1.15". A rate of three or more characters leaves v1per1
-                                        ' at its previous value.
+                                        ' "1.15". A rate of three or more characters, such as 2.5,
+                                        ' gives 1 plus the rate divided by 100.
                                         v1per1 = 1
                                     ElseIf Pvat.Length = 1 Then
                                         v1per1 = "1.0" & Pvat
                                     ElseIf Pvat.Length = 2 Then
                                         v1per1 = "1." & Pvat
+                                    Else
+                                        v1per1 = 1 + Val(Pvat) / 100
                                     End If
 
                                     ' The net price is taken out of a tax-inclusive price, e.g.
@@ -268,6 +270,8 @@ Partial Public Class Form167
                                         v1per1 = "1.0" & Pvat
                                     ElseIf Pvat.Length = 2 Then
                                         v1per1 = "1." & Pvat
+                                    Else
+                                        v1per1 = 1 + Val(Pvat) / 100
                                     End If
 
                                     d_price_i1 = d_price / v1per1
