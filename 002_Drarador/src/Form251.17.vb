@@ -171,6 +171,8 @@ Partial Public Class Form251
 
                                 ElseIf Pvat.Length = 2 Then
                                     v1per1 = "1." & Pvat
+                                Else
+                                    v1per1 = 1 + Val(Pvat) / 100
                                 End If
 
                                 If Val(DataGridView1.Rows(k).Cells("Column55").Value) = "1" Then
