@@ -201,14 +201,16 @@ Partial Public Class Form251
                                             If bas191 = "1" Then
                                                 ' The divisor is built from the rate's text: "5"
                                                 ' gives 1.05 and "15" gives 1.15. A rate of three or
-                                                ' more characters matches no branch and leaves
-                                                ' v1per1 as it was.
+                                                ' more characters, such as 2.5, gives 1 plus the
+                                                ' rate divided by 100.
                                                 If Pvat = "0" Then
                                                     v1per1 = 1
                                                 ElseIf Pvat.Length = 1 Then
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
                                                 ' Example: a price of 115 with Pvat 15 divides by
                                                 ' 1.15 to give 100. The result is then rounded with
@@ -352,6 +354,8 @@ Partial Public Class Form251
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
                                         d_price_i1 = d_price / v1per1
                                         d_price_i1 = CDbl(Format(d_price_i1, "" & countn & ""))
@@ -661,6 +665,8 @@ Partial Public Class Form251
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
                                                 d_price_i1 = d_price / v1per1
                                                 d_price_i1 = CDbl(Format(d_price_i1, "" & countn & ""))
@@ -781,6 +787,8 @@ Partial Public Class Form251
                                             v1per1 = "1.0" & Pvat
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = "1." & Pvat
+                                        Else
+                                            v1per1 = 1 + Val(Pvat) / 100
                                         End If
                                         d_price_i1 = d_price / v1per1
                                         d_price_i1 = CDbl(Format(d_price_i1, "" & countn & ""))
