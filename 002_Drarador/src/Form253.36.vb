@@ -65,6 +65,8 @@ Partial Public Class form253
                             v1per1 = "1.0" & Pvat
                         ElseIf Pvat.Length = 2 Then
                             v1per1 = "1." & Pvat
+                        Else
+                            v1per1 = 1 + Val(Pvat) / 100
                         End If
 
 
