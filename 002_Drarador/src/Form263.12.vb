@@ -221,6 +221,8 @@ Partial Public Class Form263
                                                         v1per1 = "1.0" & Pvat
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = "1." & Pvat
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
                                                 End If
                                                 ' Removes the tax from a tax-inclusive price. For
@@ -392,6 +394,8 @@ Partial Public Class Form263
                                                 v1per1 = "1.0" & Pvat
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = "1." & Pvat
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
                                         End If
                                         d_price_i1 = d_price / v1per1
@@ -731,6 +735,8 @@ Partial Public Class Form263
                                                             v1per1 = "1.0" & Pvat
                                                         ElseIf Pvat.Length = 2 Then
                                                             v1per1 = "1." & Pvat
+                                                        Else
+                                                            v1per1 = 1 + Val(Pvat) / 100
                                                         End If
                                                     End If
                                                     d_price_i1 = d_price / v1per1
@@ -856,6 +862,8 @@ Partial Public Class Form263
                                                     v1per1 = "1.0" & Pvat
                                                 ElseIf Pvat.Length = 2 Then
                                                     v1per1 = "1." & Pvat
+                                                Else
+                                                    v1per1 = 1 + Val(Pvat) / 100
                                                 End If
                                             End If
                                             d_price_i1 = d_price / v1per1
