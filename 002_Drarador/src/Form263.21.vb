@@ -181,6 +181,8 @@ Partial Public Class Form263
                                     v1per1 = "1.0" & Pvat
                                 ElseIf Pvat.Length = 2 Then
                                     v1per1 = "1." & Pvat
+                                Else
+                                    v1per1 = 1 + Val(Pvat) / 100
                                 End If
                                 If Val(DataGridView1.Rows(io2).Cells("Column55").Value) = "1" Then
                                     ' The tax-inclusive price in Column44 is divided by 1 plus the
