@@ -191,7 +191,9 @@ Partial Public Class Form251
 
             ' trea1 values 0 to 9 map to a price category label. Any other value leaves ComboBox6
             ' unchanged.
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 If data_row22("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
                 ElseIf data_row22("trea1") = "1" Then
@@ -237,8 +239,8 @@ Partial Public Class Form251
                 End If
             End If
 
-            ToolStripComboBox3.Text = data_row22("trea14")
-            TextBox4.Text = data_row22("trea17")
+            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22("trea14")
+            If kk22 = "0" Then TextBox4.Text = data_row22("trea17")
             ListBox2.Visible = False
             ' Focus moves on to TextBox7 so entry continues after the pick.
             TextBox7.Focus()
@@ -357,7 +359,9 @@ Partial Public Class Form251
             ' exception occurs in between, it stays 0.
             hoo1 = "0"
 
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
 
                 If data_row22("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
