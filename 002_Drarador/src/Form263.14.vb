@@ -163,7 +163,9 @@ Partial Public Class Form263
 
             ' trea1 values 0 to 9 map to the same ten price levels in the Arabic and English
             ' lists. Any other value leaves ComboBox6 unchanged.
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 If data_row22("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
                 ElseIf data_row22("trea1") = "1" Then
@@ -209,8 +211,8 @@ Partial Public Class Form263
                 End If
             End If
 
-            ToolStripComboBox3.Text = data_row22("trea14")
-            TextBox4.Text = data_row22("trea17")
+            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22("trea14")
+            If kk22 = "0" Then TextBox4.Text = data_row22("trea17")
             ListBox2.Visible = False
             ' Moves the cursor on to the next entry field once the customer is filled in.
             TextBox7.Focus()
@@ -314,7 +316,9 @@ Partial Public Class Form263
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             ' hoo1 is "0" while ComboBox6 is being set from the account and "1" once that is done.
             hoo1 = "0"
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
                 If data_row22("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
                 ElseIf data_row22("trea1") = "1" Then
