@@ -200,7 +200,9 @@ Partial Public Class form253
 
             Prev(Me.TextBox2.Text.Trim, datese22, Me.ComboBox3.Text, now_orderz)
 
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
 
 
                 ' trea1 codes "0" to "9" map to a price-level caption in the current language. Any
@@ -252,9 +254,9 @@ Partial Public Class form253
                 End If
             End If
 
-            ToolStripComboBox3.Text = data_row22.Item("trea14")
+            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22.Item("trea14")
 
-            TextBox4.Text = data_row2.Item("trea17")
+            If kk22 = "0" Then TextBox4.Text = data_row22.Item("trea17")
 
             ListBox2.Visible = False
 
@@ -366,7 +368,9 @@ Partial Public Class form253
             ' hoo1 is "0" while ComboBox6 is being set and "1" once that is done. An exception in
             ' between leaves it at "0".
             hoo1 = "0"
-            If close_lan = "1" Or close_lan = "3" Then
+            If kk22 <> "0" Then
+                ' Without exactly one matching account the price level is left as it was.
+            ElseIf close_lan = "1" Or close_lan = "3" Then
 
                 If data_row22.Item("trea1") = "0" Then
                     ComboBox6.Text = "مستهلك"
