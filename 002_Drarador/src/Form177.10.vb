@@ -307,6 +307,12 @@ Partial Public Class Form177
         End Try
     End Sub
 
+    Private enterRow177 As Integer = -1
+    Private Sub DataGridView2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView2.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            enterRow177 = If(DataGridView2.CurrentRow Is Nothing, -1, DataGridView2.CurrentRow.Index)
+        End If
+    End Sub
     Private Sub DataGridView2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DataGridView2.KeyPress
 
         Try
@@ -314,10 +320,10 @@ Partial Public Class Form177
             If e.KeyChar = Chr(13) Then
                 Dim tt As Integer
                 Try
-                    ' When Enter reaches KeyPress, the grid has already moved the current row
-                    ' down one, so 1 is subtracted to get the row the user was on. If there is
+                    ' When Enter reaches KeyPress, the grid may already have moved the current
+                    ' row down, so the row that was current on KeyDown is used. If there is
                     ' no current row, row 0 is used.
-                    tt = DataGridView2.CurrentRow.Index.ToString - 1
+                    tt = If(enterRow177 >= 0, enterRow177, DataGridView2.CurrentRow.Index)
                 Catch ex As Exception
                     tt = 0
                 End Try
