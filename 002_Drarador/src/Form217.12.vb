@@ -526,6 +526,7 @@ Partial Public Class Form217
                 MsgBox("عذراً لاتملك صلاحية حذف هذه الفاتورة", MsgBoxStyle.MsgBoxRight, "تنبيه")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4129")
         Finally
             Me.Cursor = Cursors.Default
             ProgressBar1.Value = 0
@@ -600,7 +601,7 @@ Partial Public Class Form217
                             DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = Val(DataGridView1.Rows(mow_data1_row).Cells("Column7").Value) * Val(DataGridView1.Rows(mow_data1_row).Cells("Column3").Value)
                             DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                             unit_2 = Val(data_row11.Item("trem27"))
-                            DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                            DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                             DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = (data_row11.Item("trem8"))
                             DataGridView1.Rows(mow_data1_row).Cells("Column29").Value = (data_row11.Item("trem26"))
 
@@ -655,7 +656,7 @@ aze:
                                 DataGridView1.Rows(mow_data1_row).Cells("Column8").Value = Val(DataGridView1.Rows(mow_data1_row).Cells("Column7").Value) * Val(DataGridView1.Rows(mow_data1_row).Cells("Column3").Value)
                                 DataGridView1.Rows(mow_data1_row).Cells("Column11").Value = ComboBox2.Text
                                 unit_2 = Val(data_row11.Item("trem27"))
-                                DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = unit_2 * DataGridView1.Rows(uu).Cells("Column3").Value
+                                DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = unit_2 * DataGridView1.Rows(mow_data1_row).Cells("Column3").Value
                                 DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = (data_row11.Item("trem8"))
                                 DataGridView1.Rows(mow_data1_row).Cells("Column29").Value = (data_row11.Item("trem26"))
 
