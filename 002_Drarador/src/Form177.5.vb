@@ -236,7 +236,7 @@ Partial Public Class Form177
 
                                     DataGridView1.Rows(uu).Cells("Column2").Value = data_row1("mname")
                                     DataGridView1.Rows(uu).Cells("Column15").Value = data_row1("trem1")
-                                    Get_price_un(DataGridView1.Rows(uu).Cells("Column2").Value, ComboBox6.Text, DataGridView1.Rows(it).Cells("Column4").Value, DataGridView1.Rows(it).Cells("Column1").Value)
+                                    Get_price_un(DataGridView1.Rows(uu).Cells("Column2").Value, ComboBox6.Text, DataGridView1.Rows(uu).Cells("Column4").Value, DataGridView1.Rows(uu).Cells("Column1").Value)
                                     DataGridView1.Rows(uu).Cells("Column7").Value = d_price
                                     DataGridView1.Rows(uu).Cells("Column8").Value = Val(DataGridView1.Rows(uu).Cells("Column7").Value) * Val(DataGridView1.Rows(uu).Cells("Column3").Value)
                                     DataGridView1.Rows(uu).Cells("Column28").Value = data_row1("trem8")
@@ -272,7 +272,7 @@ Partial Public Class Form177
 
                                         DataGridView1.Rows(uu).Cells("Column2").Value = data_row1("mname")
                                         DataGridView1.Rows(uu).Cells("Column15").Value = data_row1("trem1")
-                                        Get_price_un(DataGridView1.Rows(uu).Cells("Column2").Value, ComboBox6.Text, DataGridView1.Rows(it).Cells("Column4").Value, DataGridView1.Rows(it).Cells("Column1").Value)
+                                        Get_price_un(DataGridView1.Rows(uu).Cells("Column2").Value, ComboBox6.Text, DataGridView1.Rows(uu).Cells("Column4").Value, DataGridView1.Rows(uu).Cells("Column1").Value)
                                         DataGridView1.Rows(uu).Cells("Column7").Value = d_price
                                         DataGridView1.Rows(uu).Cells("Column8").Value = Val(DataGridView1.Rows(uu).Cells("Column7").Value) * Val(DataGridView1.Rows(uu).Cells("Column3").Value)
                                         DataGridView1.Rows(uu).Cells("Column28").Value = data_row1("trem8")
