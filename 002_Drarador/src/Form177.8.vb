@@ -347,7 +347,7 @@ Partial Public Class Form177
 
             Str01.Close()
 
-            Dim connect As New SqlClient.SqlConnection(CSUD)
+            Using connect As New SqlClient.SqlConnection(CSUD)
             Dim dcom1 As New SqlClient.SqlCommand
 
             Dim sql_one = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -356,6 +356,7 @@ Partial Public Class Form177
             connect.Open()
             cmd.ExecuteNonQuery()
             connect.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation + vbOKOnly, "DorroRio - A4993")
