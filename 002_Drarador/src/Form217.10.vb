@@ -370,7 +370,7 @@ Partial Public Class Form217
             PictureBox1.Image.Save(MS1, PictureBox1.Image.RawFormat)
             Dim arrImage() As Byte = MS1.ToArray()
             MS1.Close()
-            Dim con As New SqlConnection(CSUD)
+            Using con As New SqlConnection(CSUD)
             Dim str As String
             Dim oCmd1 As New SqlCommand
             str = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -379,6 +379,7 @@ Partial Public Class Form217
             con.Open()
             Cmd.ExecuteNonQuery()
             con.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4993")
         End Try
