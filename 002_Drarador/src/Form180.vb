@@ -952,10 +952,13 @@ chek21:
 
             myCmd15.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = arrImage14
 
-            connection14.Open()
+            Try
+                connection14.Open()
 
-            myCmd15.ExecuteNonQuery()
-            connection14.Close()
+                myCmd15.ExecuteNonQuery()
+            Finally
+                connection14.Close()
+            End Try
 chek7:
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4322")
