@@ -399,6 +399,9 @@ Public Class Form186
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kkch As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImage As Image = PictureBox1.Image
+            PictureBox1.Image = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' Uses the stored logo only when exactly one image matches the report name. Otherwise
             ' it loads wph.jpg from the pp1 folder.
             If kkch = 0 Then
@@ -427,8 +430,11 @@ Public Class Form186
 
             oconn.Open()
 
-            photoCmd.ExecuteNonQuery()
-            oconn.Close()
+            Try
+                photoCmd.ExecuteNonQuery()
+            Finally
+                oconn.Close()
+            End Try
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4148")
@@ -545,7 +551,7 @@ Public Class Form186
 
     End Sub
     ''' <summary>
-    ''' Counts rows whose third cell (Column20) is not empty, leaving dr121 at that count minus one,
+    ''' Counts rows whose third cell (Column20) is not empty or holds a database null, leaving dr121 at that count minus one,
     ''' or -1 when none. The loop has no end test that can fail in practice. It stops when Rows(k12)
     ''' runs past the last row and throws, and the empty Catch swallows that.
     ''' </summary>
@@ -555,7 +561,7 @@ Public Class Form186
             dr121 = -1
             Dim k12 As Integer = 0
             Do
-                If CStr(DataGridView1.Rows(k12).Cells(2).Value) <> "" Then
+                If TypeOf DataGridView1.Rows(k12).Cells(2).Value Is DBNull OrElse CStr(DataGridView1.Rows(k12).Cells(2).Value) <> "" Then
                     dr121 += 1
 
                 End If
