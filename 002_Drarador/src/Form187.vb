@@ -75,7 +75,7 @@ Public Class Form187
             ElseIf bas84 = "6" Or bas84 = "0" Then
                 twn1 = DateTimePicker1.Text.ToString
                 twn2 = DateTimePicker2.Text.ToString
-                If strtdate.Substring(2, 1).ToString = "/" Then
+                If twn1.Substring(2, 1).ToString = "/" Then
                     ' The dd/MM/yyyy picker text is reordered to yyyy/MM/dd by position. For
                     ' example, 05/03/2024 becomes 2024/03/05.
                     Dim date1 As String = twn1.Substring(0, 2).ToString
@@ -150,6 +150,9 @@ Public Class Form187
             kk = dh.Tables(0).Rows.Count - 1
             Dim picMemoryStream As MemoryStream
             Dim buffer() As Byte
+            Dim oldImage As Image = PictureBox1.Image
+            PictureBox1.Image = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             If kk = 0 Then
                 Dim data As Byte() = DirectCast(dh.Tables(0).Rows(kk)("photo"), Byte())
                 ' The stream stays open because an Image made by FromStream needs its stream for
@@ -167,7 +170,7 @@ Public Class Form187
             buffer = picMemoryStream.ToArray()
             picMemoryStream.Close()
 
-            Dim sqlCN As New SqlConnection(CSUD)
+            Using sqlCN As New SqlConnection(CSUD)
             Dim sqlCM As New SqlCommand()
 
             Dim SQLSave As String = "INSERT INTO hamzaphp(Photo)" _
@@ -179,6 +182,7 @@ Public Class Form187
             sqlCN.Open()
             sqlCM.ExecuteNonQuery()
             sqlCN.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5451")
             MsgBox("هناك خطأ في صورة شعار التقرير الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
@@ -569,7 +573,7 @@ Public Class Form187
     ''' </summary>
     Sub prev(ByVal name_187 As String)
 
-        ' Any failure in this routine is swallowed, so the statement then loads without its
+        ' Any failure in this routine is reported, and the statement then loads without its
         ' opening row.
         Try
             names = Modify_table(name_187)
@@ -634,7 +638,7 @@ Public Class Form187
             DataGridView1.Item(9, rer).Value = ""
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4373")
         End Try
     End Sub
     ''' <summary>
@@ -658,7 +662,7 @@ Public Class Form187
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         Try
 
-            strSQL1 = "select * from bchek where acount = @acount"
+            strSQL1 = "select * from bchek where acount = @acount order by bdate asc"
             data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@acount", TextBox1.Text.Trim)
             data_set1 = New DataSet
