@@ -50,18 +50,19 @@ Partial Public Class Form189
     Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseUp
         If DataGridView1.Rows.Count >= -1 Then
             Try
-                ' The double-click handler reads only the fields captured here. If there is no
-                ' current cell, or a cell holds DBNull and can't go into a String, the exception
-                ' is swallowed. The fields not yet reached keep the values from the previous row.
+                ' The double-click handler reads only the fields captured here. They are cleared
+                ' first, so no value from the previous row is kept. A DBNull cell is read as "".
+                mhm = Nothing : mhm1 = Nothing : Invoice_Branch = Nothing : kindd1 = Nothing
+                itme_dete = Nothing : itme_code = Nothing : itme_name = Nothing
                 Dim colIndex As Integer = DataGridView1.CurrentCell.ColumnIndex
                 Dim rowIndex As Integer = DataGridView1.CurrentRow.Index.ToString()
-                mhm = DataGridView1.Rows(rowIndex).Cells("Column2").Value
-                mhm1 = DataGridView1.Rows(rowIndex).Cells("Column3").Value
-                Invoice_Branch = DataGridView1.Rows(rowIndex).Cells("Column12").Value
-                kindd1 = DataGridView1.Rows(rowIndex).Cells("Column23").Value
-                itme_dete = DataGridView1.Rows(rowIndex).Cells("Column1").Value
-                itme_code = DataGridView1.Rows(rowIndex).Cells("Column4").Value
-                itme_name = DataGridView1.Rows(rowIndex).Cells("Column5").Value
+                mhm = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column2").Value)
+                mhm1 = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column3").Value)
+                Invoice_Branch = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column12").Value)
+                kindd1 = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column23").Value)
+                itme_dete = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column1").Value)
+                itme_code = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column4").Value)
+                itme_name = Convert.ToString(DataGridView1.Rows(rowIndex).Cells("Column5").Value)
 
             Catch ex As Exception
             End Try
@@ -314,6 +315,9 @@ Partial Public Class Form189
             tmptable = New DataSet
             Call da.Fill(tmptable)
             Dim col_count As Integer = tmptable.Tables(0).Rows.Count - 1
+            Dim oldImage As Image = PictureBox1.Image
+            PictureBox1.Image = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' A stored image is used only when exactly one hamzaph row matches. With zero or
             ' several matches, the file pp1 & "wph.jpg" is loaded instead.
             If col_count = 0 Then
@@ -335,9 +339,12 @@ Partial Public Class Form189
             Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim comm As New SqlCommand(sql, conn)
             comm.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = Bytes
-            conn.Open()
-            comm.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                comm.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
 
         Catch ex As Exception
             ' Any failure here is only shown in a message box, and the caller still opens the
