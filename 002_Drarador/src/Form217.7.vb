@@ -78,7 +78,7 @@ Partial Public Class Form217
 
     ''' <summary>
     ''' Returns total a_in minus total a_out over rows with v_end on or before t2. For in 10 + 5 and
-    ''' out 12, it returns 3. Any error returns 0, which chek_date_ex reads as no stock.
+    ''' out 12, it returns 3. Null amounts count as 0; any other error is passed on to chek_date_ex.
     ''' </summary>
     Public Function jard_exp(ByVal t1 As String, ByVal t2 As String) As Object
         Try
@@ -92,12 +92,12 @@ Partial Public Class Form217
             Dim b As Decimal = 0
             For j As Integer = 0 To kk3
                 data_row3 = data_set3.Tables(0).Rows(j)
-                a = a + data_row3("a_in")
-                b = b + data_row3("a_out")
+                a = a + If(IsDBNull(data_row3("a_in")), 0D, data_row3("a_in"))
+                b = b + If(IsDBNull(data_row3("a_out")), 0D, data_row3("a_out"))
             Next
             jard_exp = a - b
         Catch ex As Exception
-            jard_exp = 0D
+            Throw
         End Try
     End Function
 
