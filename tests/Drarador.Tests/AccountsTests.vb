@@ -209,6 +209,31 @@ Public Class AccountsTests
         Assert.Equal(2, Rows("select * from libraa23 where taa02 = '926201'").Count)
     End Sub
 
+    ' Chart of accounts (Form113) > account groups (Form179): a group chosen from the list, renamed and saved, is saved
+    ' again when Save is pressed a second time (its own new name was reported as in use, since the serial kept from
+    ' the load was that of the row the first save replaced).
+    <Fact>
+    Public Sub ARenamedAccountGroupIsSavedASecondTime()
+        Dim f = program.MainForm()
+        Dim texts As New List(Of String)
+        WithScreens(Sub(boxes)
+                        Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                        Dim g = CType(Opened("Form179", Sub() a.ToolStripButton7.PerformClick()), Form179)
+                        g.TextBox1.Text = "GrFirst179"
+                        g.ToolStripButton2.PerformClick()
+                        g.ListView2.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = "GrFirst179").Selected = True
+                        Raise(g.ListView2, "OnClick", EventArgs.Empty)
+                        g.TextBox1.Text = "GrSecond179"
+                        g.ToolStripButton2.PerformClick()
+                        boxes.Texts.Clear()
+                        g.ToolStripButton2.PerformClick()
+                        texts.AddRange(boxes.Texts)
+                    End Sub)
+        Assert.DoesNotContain("الرجاء التحقق من اسم المجموعة لانه مستخدم", texts)
+        Assert.Contains("لقد تم تعديل اسم مجموعة الحسابات بنجاح", texts)
+        Assert.Single(Rows("select * from libraa12 where taa04 = 'GrSecond179'"))
+    End Sub
+
     ' Address book (Form138): with no list filter the empty book lists nothing with no message (A3081 came from
     ' selecting a first row that was not there), and saving a card reloads the list with every card (it reran the
     ' duplicate check's query, which names @nn1).
