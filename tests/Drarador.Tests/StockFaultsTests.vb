@@ -63,6 +63,32 @@ Public Class StockFaultsTests
         End Try
     End Sub
 
+    ' Invoices > goods-in invoice (Form177): in the item search panel, Enter on the last item found puts that item into
+    ' the invoice (the row above it was taken, as if Enter had already moved the list down a row).
+    <Fact>
+    Public Sub EnterOnTheLastItemFoundPutsThatItem()
+        Dim f = Company()
+        Dim acc = Account(f, "3605", "ادخال مواد ب36ج")
+        Item(f, "I36S1", "مسطرة ب36 أ", acc) : Item(f, "I36S2", "مسطرة ب36 ب", acc)
+        Dim shown = {bas510, bas513, bas511, bas656, bas657}
+        bas510 = 1 : bas513 = 1 : bas511 = If(bas511 = "", "120", bas511) : bas656 = If(bas656 = "", acc, bas656) : bas657 = acc
+        Try
+            WithScreens(Sub(boxes)
+                            Dim g = CType(Opened("Form177", Sub() ProgramFixture.ClickMenu(f, "ButtonItem58")), Form177)
+                            g.Panel3.Visible = True : g.RadioButton6.Checked = True : g.TextBox10.Text = "مسطرة ب36"
+                            Assert.Equal(2, g.DataGridView2.Rows.Count)
+                            Dim last = g.DataGridView2.Rows(1)
+                            Dim code = CStr(last.Cells("Column54").Value)
+                            g.DataGridView2.CurrentCell = last.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.ColumnIndex > 0 AndAlso c.Visible)
+                            Raise(g.DataGridView2, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                            Raise(g.DataGridView2, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                            Assert.Equal(code, CStr(g.DataGridView1.Rows(0).Cells("Column1").Value))
+                        End Sub)
+        Finally
+            bas510 = shown(0) : bas513 = shown(1) : bas511 = shown(2) : bas656 = shown(3) : bas657 = shown(4)
+        End Try
+    End Sub
+
     ' Invoices > import invoice (Form77): printing with no logo saved (no hamzaph row) shows the preview without a
     ' logo and no message.
     <Fact>
