@@ -110,16 +110,21 @@ Partial Public Class Form103
         End Try
     End Sub
 
+    Private enterRow103 As Integer = -1
+    Private Sub DataGridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView2.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            enterRow103 = If(DataGridView2.CurrentRow Is Nothing, -1, DataGridView2.CurrentRow.Index)
+        End If
+    End Sub
     Private Sub DataGridView2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DataGridView2.KeyPress
         Try
 
             If e.KeyChar = Chr(13) Then
                 Dim rr As Integer
                 Try
-                    ' Enter takes the row above CurrentRow, unlike double-click. With a single row
-                    ' Enter does not move, so an index of -1 takes row 0.
-                    rr = DataGridView2.CurrentRow.Index.ToString - 1
-                    If rr < 0 Then rr = "0"
+                    ' Enter takes the row that was current when it went down (KeyDown), before
+                    ' the grid moved on; on the last or only row the grid does not move.
+                    rr = If(enterRow103 >= 0, enterRow103, DataGridView2.CurrentRow.Index)
                 Catch ex As Exception
                     rr = "0"
                 End Try
