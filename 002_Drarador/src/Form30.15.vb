@@ -328,25 +328,24 @@ Partial Public Class Form30
                 ' "10,5". CSng above reads it back with the same culture, so the value survives
                 ' the round trip on the same machine.
                 Label2.Text = FontDialog1.Font.Size
-                ' Style.ToString gives the names of the set flags, joined by ", ". Only an exact
-                ' match counts. For example, Bold with Underline gives "Bold, Underline", which
-                ' matches none of these tests, so the bold and italic buttons end up cleared.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli105 = 1
                     Button105.BackColor = System.Drawing.Color.Gold
                 Else
                     cli105 = 0
                     Button105.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli104 = 1
                     Button104.BackColor = System.Drawing.Color.Gold
                 Else
                     cli104 = 0
                     Button104.BackColor = System.Drawing.Color.Transparent
                 End If
-                ' This test must stay after the two above. For "Bold, Italic" both of those tests
-                ' have just cleared their buttons, and this step turns them back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli105 = 1
                     Button105.BackColor = System.Drawing.Color.Gold
@@ -396,14 +395,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label52.Text = FontDialog1.Font.Name
                 Label51.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli112 = 1
                     Button112.BackColor = System.Drawing.Color.Gold
                 Else
                     cli112 = 0
                     Button112.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli111 = 1
                     Button111.BackColor = System.Drawing.Color.Gold
                 Else
@@ -455,14 +454,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label54.Text = FontDialog1.Font.Name
                 Label53.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli119 = 1
                     Button119.BackColor = System.Drawing.Color.Gold
                 Else
                     cli119 = 0
                     Button119.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli118 = 1
                     Button118.BackColor = System.Drawing.Color.Gold
                 Else
@@ -514,14 +513,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label56.Text = FontDialog1.Font.Name
                 Label55.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli126 = 1
                     Button126.BackColor = System.Drawing.Color.Gold
                 Else
                     cli126 = 0
                     Button126.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli125 = 1
                     Button125.BackColor = System.Drawing.Color.Gold
                 Else
@@ -576,14 +575,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label108.Text = FontDialog1.Font.Name
                 Label107.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli308 = 1
                     Button308.BackColor = System.Drawing.Color.Gold
                 Else
                     cli308 = 0
                     Button308.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli307 = 1
                     Button307.BackColor = System.Drawing.Color.Gold
                 Else
@@ -638,14 +637,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label58.Text = FontDialog1.Font.Name
                 Label57.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli133 = 1
                     Button133.BackColor = System.Drawing.Color.Gold
                 Else
                     cli133 = 0
                     Button133.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli132 = 1
                     Button132.BackColor = System.Drawing.Color.Gold
                 Else
