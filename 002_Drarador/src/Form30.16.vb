@@ -49,25 +49,24 @@ Partial Public Class Form30
                 Label59.Text = FontDialog1.Font.Size
 
 
-                ' The match is against the whole flags name of the style, which joins combined
-                ' styles with ", ". This branch holds only when the style is exactly "Bold".
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli140 = 1
                     Button140.BackColor = Color.Gold
                 Else
                     cli140 = 0
                     Button140.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli139 = 1
                     Button139.BackColor = Color.Gold
                 Else
                     cli139 = 0
                     Button139.BackColor = Color.Transparent
                 End If
-                ' This block must stay after the bold and italic checks. For "Bold, Italic" both
-                ' of those fall to their Else branches and clear the toggles, and this block turns
-                ' them back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
                     cli140 = 1
                     Button140.BackColor = Color.Gold
@@ -124,14 +123,14 @@ Partial Public Class Form30
                 Label61.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli147 = 1
                     Button147.BackColor = Color.Gold
                 Else
                     cli147 = 0
                     Button147.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli146 = 1
                     Button146.BackColor = Color.Gold
                 Else
@@ -188,14 +187,14 @@ Partial Public Class Form30
                 Label63.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli154 = 1
                     Button154.BackColor = Color.Gold
                 Else
                     cli154 = 0
                     Button154.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli153 = 1
                     Button153.BackColor = Color.Gold
                 Else
@@ -252,14 +251,14 @@ Partial Public Class Form30
                 Label148.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli435 = 1
                     Button435.BackColor = Color.Gold
                 Else
                     cli435 = 0
                     Button435.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli434 = 1
                     Button434.BackColor = Color.Gold
                 Else
@@ -316,14 +315,14 @@ Partial Public Class Form30
                 Label65.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli161 = 1
                     Button161.BackColor = Color.Gold
                 Else
                     cli161 = 0
                     Button161.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli160 = 1
                     Button160.BackColor = Color.Gold
                 Else
@@ -380,14 +379,14 @@ Partial Public Class Form30
                 Label136.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli406 = 1
                     Button406.BackColor = Color.Gold
                 Else
                     cli406 = 0
                     Button406.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli405 = 1
                     Button405.BackColor = Color.Gold
                 Else
@@ -444,14 +443,14 @@ Partial Public Class Form30
                 Label67.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli168 = 1
                     Button168.BackColor = Color.Gold
                 Else
                     cli168 = 0
                     Button168.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli167 = 1
                     Button167.BackColor = Color.Gold
                 Else
@@ -508,14 +507,14 @@ Partial Public Class Form30
                 Label69.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli175 = 1
                     Button175.BackColor = Color.Gold
                 Else
                     cli175 = 0
                     Button175.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli174 = 1
                     Button174.BackColor = Color.Gold
                 Else
