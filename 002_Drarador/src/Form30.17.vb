@@ -43,26 +43,24 @@ Partial Public Class Form30
                 ' The Single becomes text in the current culture, so 9.75 is stored as "9.75" or
                 ' "9,75". CSng above reads it back under that same culture.
                 Label71.Text = FontDialog1.Font.Size
-                ' FontStyle is a flags enum whose ToString joins the set flags with ", "; for
-                ' example, Bold plus Italic gives "Bold, Italic". Each test compares the whole
-                ' text, so it holds only when exactly that combination is set.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli182 = 1
                     Button182.BackColor = Color.Gold
                 Else
                     cli182 = 0
                     Button182.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli181 = 1
                     Button181.BackColor = Color.Gold
                 Else
                     cli181 = 0
                     Button181.BackColor = Color.Transparent
                 End If
-                ' This block must stay after the two single-style tests. For "Bold, Italic" both
-                ' of those take their Else branch and clear the toggles, and this block turns them
-                ' back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli182 = 1
                     Button182.BackColor = Color.Gold
@@ -114,22 +112,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label74.Text = FontDialog1.Font.Name
                 Label73.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli189 = 1
                     Button189.BackColor = Color.Gold
                 Else
                     cli189 = 0
                     Button189.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli188 = 1
                     Button188.BackColor = Color.Gold
                 Else
                     cli188 = 0
                     Button188.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli189 = 1
                     Button189.BackColor = Color.Gold
@@ -178,22 +176,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label76.Text = FontDialog1.Font.Name
                 Label75.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli196 = 1
                     Button196.BackColor = Color.Gold
                 Else
                     cli196 = 0
                     Button196.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli195 = 1
                     Button195.BackColor = Color.Gold
                 Else
                     cli195 = 0
                     Button195.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli196 = 1
                     Button196.BackColor = Color.Gold
@@ -242,22 +240,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label78.Text = FontDialog1.Font.Name
                 Label77.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli203 = 1
                     Button203.BackColor = Color.Gold
                 Else
                     cli203 = 0
                     Button203.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli202 = 1
                     Button202.BackColor = Color.Gold
                 Else
                     cli202 = 0
                     Button202.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli203 = 1
                     Button203.BackColor = Color.Gold
@@ -306,22 +304,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label80.Text = FontDialog1.Font.Name
                 Label79.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli210 = 1
                     Button210.BackColor = Color.Gold
                 Else
                     cli210 = 0
                     Button210.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli209 = 1
                     Button209.BackColor = Color.Gold
                 Else
                     cli209 = 0
                     Button209.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli210 = 1
                     Button210.BackColor = Color.Gold
@@ -370,22 +368,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label82.Text = FontDialog1.Font.Name
                 Label81.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli217 = 1
                     Button217.BackColor = Color.Gold
                 Else
                     cli217 = 0
                     Button217.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli216 = 1
                     Button216.BackColor = Color.Gold
                 Else
                     cli216 = 0
                     Button216.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli217 = 1
                     Button217.BackColor = Color.Gold
@@ -434,22 +432,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label84.Text = FontDialog1.Font.Name
                 Label83.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli224 = 1
                     Button224.BackColor = Color.Gold
                 Else
                     cli224 = 0
                     Button224.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli223 = 1
                     Button223.BackColor = Color.Gold
                 Else
                     cli223 = 0
                     Button223.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli224 = 1
                     Button224.BackColor = Color.Gold
@@ -500,22 +498,22 @@ Partial Public Class Form30
             If Not FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
                 Label212.Text = FontDialog1.Font.Name
                 Label213.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli602 = 1
                     Button602.BackColor = Color.Gold
                 Else
                     cli602 = 0
                     Button602.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli603 = 1
                     Button603.BackColor = Color.Gold
                 Else
                     cli603 = 0
                     Button603.BackColor = Color.Transparent
                 End If
-                ' This must follow the single-style tests, which clear both toggles for "Bold,
-                ' Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli602 = 1
                     Button602.BackColor = Color.Gold
