@@ -41,24 +41,24 @@ Partial Public Class Form30
                 ' The Single size is stored as text by implicit conversion, so 10.5 becomes "10.5"
                 ' in the current culture. It is parsed back the same way on the next open.
                 Label201.Text = FontDialog1.Font.Size
-                ' This compares the full flag text of the style, so it matches only a style that
-                ' is exactly Bold.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli560 = 1
                     Button560.BackColor = Color.Gold
                 Else
                     cli560 = 0
                     Button560.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli561 = 1
                     Button561.BackColor = Color.Gold
                 Else
                     cli561 = 0
                     Button561.BackColor = Color.Transparent
                 End If
-                ' This must stay after the separate Bold and Italic checks. Both of those reset
-                ' their flag to 0 for "Bold, Italic", and this block turns both back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli560 = 1
                     Button560.BackColor = Color.Gold
@@ -108,14 +108,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label202.Text = FontDialog1.Font.Name
                 Label203.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli567 = 1
                     Button567.BackColor = Color.Gold
                 Else
                     cli567 = 0
                     Button567.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli568 = 1
                     Button568.BackColor = Color.Gold
                 Else
@@ -167,14 +167,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label209.Text = FontDialog1.Font.Name
                 Label208.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli589 = 1
                     Button589.BackColor = Color.Gold
                 Else
                     cli589 = 0
                     Button589.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli588 = 1
                     Button588.BackColor = Color.Gold
                 Else
@@ -226,14 +226,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label207.Text = FontDialog1.Font.Name
                 Label206.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli585 = 1
                     Button585.BackColor = Color.Gold
                 Else
                     cli585 = 0
                     Button585.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli584 = 1
                     Button584.BackColor = Color.Gold
                 Else
@@ -285,14 +285,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label205.Text = FontDialog1.Font.Name
                 Label204.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli581 = 1
                     Button581.BackColor = Color.Gold
                 Else
                     cli581 = 0
                     Button581.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli580 = 1
                     Button580.BackColor = Color.Gold
                 Else
@@ -344,14 +344,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label86.Text = FontDialog1.Font.Name
                 Label85.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli231 = 1
                     Button231.BackColor = Color.Gold
                 Else
                     cli231 = 0
                     Button231.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli230 = 1
                     Button230.BackColor = Color.Gold
                 Else
@@ -405,14 +405,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label215.Text = FontDialog1.Font.Name
                 Label216.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli609 = 1
                     Button609.BackColor = Color.Gold
                 Else
                     cli609 = 0
                     Button609.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli610 = 1
                     Button610.BackColor = Color.Gold
                 Else
@@ -466,14 +466,14 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label219.Text = FontDialog1.Font.Name
                 Label220.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli623 = 1
                     Button623.BackColor = Color.Gold
                 Else
                     cli623 = 0
                     Button623.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli624 = 1
                     Button624.BackColor = Color.Gold
                 Else
