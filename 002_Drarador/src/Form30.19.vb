@@ -56,9 +56,9 @@ Partial Public Class Form30
                 ' "10.5" or "10,5". CType reads back that same form the next time the dialog
                 ' opens.
                 Label87.Text = FontDialog1.Font.Size
-                ' FontStyle is a flags enum, so ToString joins the set flags with ", ". The text
-                ' "Bold" therefore matches only a font whose style is bold alone.
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     ' Each cli field is kept equal to its toggle's Gold highlight, with 1 for on
                     ' and 0 for off.
                     cli238 = 1
@@ -68,7 +68,7 @@ Partial Public Class Form30
                     Button238.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli237 = 1
                     Button237.BackColor = Color.Gold
                 Else
@@ -76,8 +76,8 @@ Partial Public Class Form30
                     Button237.BackColor = Color.Transparent
                 End If
 
-                ' This must stay after the two exact-match checks above. For a bold italic font
-                ' those checks clear both toggles, and this block turns both back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
                     cli238 = 1
                     Button238.BackColor = Color.Gold
@@ -133,7 +133,7 @@ Partial Public Class Form30
 
                 Label90.Text = FontDialog1.Font.Name
                 Label89.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli245 = 1
                     Button245.BackColor = Color.Gold
                 Else
@@ -141,7 +141,7 @@ Partial Public Class Form30
                     Button245.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli244 = 1
                     Button244.BackColor = Color.Gold
                 Else
@@ -149,8 +149,8 @@ Partial Public Class Form30
                     Button244.BackColor = Color.Transparent
                 End If
 
-                ' As in Button239_Click, this block must follow the bold and italic checks, which
-                ' both clear the toggles for a bold italic font.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
                     cli245 = 1
                     Button245.BackColor = Color.Gold
@@ -201,7 +201,7 @@ Partial Public Class Form30
 
                 Label92.Text = FontDialog1.Font.Name
                 Label91.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli252 = 1
                     Button252.BackColor = Color.Gold
                 Else
@@ -209,7 +209,7 @@ Partial Public Class Form30
                     Button252.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli251 = 1
                     Button251.BackColor = Color.Gold
                 Else
@@ -267,7 +267,7 @@ Partial Public Class Form30
 
                 Label94.Text = FontDialog1.Font.Name
                 Label93.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli259 = 1
                     Button259.BackColor = Color.Gold
                 Else
@@ -275,7 +275,7 @@ Partial Public Class Form30
                     Button259.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli258 = 1
                     Button258.BackColor = Color.Gold
                 Else
@@ -333,7 +333,7 @@ Partial Public Class Form30
 
                 Label96.Text = FontDialog1.Font.Name
                 Label95.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli266 = 1
                     Button266.BackColor = Color.Gold
                 Else
@@ -341,7 +341,7 @@ Partial Public Class Form30
                     Button266.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli265 = 1
                     Button265.BackColor = Color.Gold
                 Else
@@ -399,7 +399,7 @@ Partial Public Class Form30
 
                 Label98.Text = FontDialog1.Font.Name
                 Label97.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli273 = 1
                     Button273.BackColor = Color.Gold
                 Else
@@ -407,7 +407,7 @@ Partial Public Class Form30
                     Button273.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli272 = 1
                     Button272.BackColor = Color.Gold
                 Else
@@ -465,7 +465,7 @@ Partial Public Class Form30
 
                 Label100.Text = FontDialog1.Font.Name
                 Label99.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli280 = 1
                     Button280.BackColor = Color.Gold
                 Else
@@ -473,7 +473,7 @@ Partial Public Class Form30
                     Button280.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli279 = 1
                     Button279.BackColor = Color.Gold
                 Else
@@ -531,7 +531,7 @@ Partial Public Class Form30
 
                 Label102.Text = FontDialog1.Font.Name
                 Label101.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli287 = 1
                     Button287.BackColor = Color.Gold
                 Else
@@ -539,7 +539,7 @@ Partial Public Class Form30
                     Button287.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli286 = 1
                     Button286.BackColor = Color.Gold
                 Else
@@ -597,7 +597,7 @@ Partial Public Class Form30
 
                 Label104.Text = FontDialog1.Font.Name
                 Label103.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli294 = 1
                     Button294.BackColor = Color.Gold
                 Else
@@ -605,7 +605,7 @@ Partial Public Class Form30
                     Button294.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli293 = 1
                     Button293.BackColor = Color.Gold
                 Else
