@@ -48,10 +48,9 @@ Partial Public Class Form30
                 ' back when the dialog is opened again.
                 Label105.Text = FontDialog1.Font.Size
 
-                ' Style.ToString joins combined flags with a comma and a space, so Bold with
-                ' Italic reads "Bold, Italic" and Bold with Underline reads "Bold, Underline".
-                ' These checks compare the whole string, not single flags.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     ' In these markers 1 goes with a gold button and 0 with a transparent one.
                     cli301 = 1
                     Button301.BackColor = Color.Gold
@@ -60,7 +59,7 @@ Partial Public Class Form30
                     Button301.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli300 = 1
                     Button300.BackColor = Color.Gold
                 Else
@@ -132,9 +131,9 @@ Partial Public Class Form30
                 ' The size is written in the current culture so that CSng above can read it back.
                 Label109.Text = FontDialog1.Font.Size
 
-                ' The whole style string is compared, so "Bold, Italic" or "Bold, Underline" does
-                ' not equal "Bold".
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli442 = 1
                     Button442.BackColor = Color.Gold
                 Else
@@ -142,7 +141,7 @@ Partial Public Class Form30
                     Button442.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli441 = 1
                     Button441.BackColor = Color.Gold
                 Else
