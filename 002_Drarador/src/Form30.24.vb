@@ -935,7 +935,7 @@ Partial Public Class Form30
                 ' The Single size is stored as text, and that text is converted back when the
                 ' dialog is next seeded.
                 Label110.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli315 = 1
                     Button315.BackColor = Color.Gold
                 Else
@@ -943,7 +943,7 @@ Partial Public Class Form30
                     Button315.BackColor = Color.Transparent
 
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli314 = 1
                     Button314.BackColor = Color.Gold
                 Else
@@ -951,8 +951,8 @@ Partial Public Class Form30
                     Button314.BackColor = Color.Transparent
 
                 End If
-                ' "Bold, Italic" matches neither exact comparison above, so both flags were just
-                ' cleared. This check sets them again.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli315 = 1
                     Button315.BackColor = Color.Gold
