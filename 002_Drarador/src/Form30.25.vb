@@ -68,7 +68,7 @@ Partial Public Class Form30
                 ' "10,5", which CSng reads back the same way next time.
                 Label112.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli322 = 1
                     Button322.BackColor = Color.Gold
                 Else
@@ -77,7 +77,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli321 = 1
                     Button321.BackColor = Color.Gold
                 Else
@@ -199,7 +199,7 @@ Partial Public Class Form30
                 Label117.Text = FontDialog1.Font.Name
                 Label116.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli336 = 1
                     Button336.BackColor = Color.Gold
                 Else
@@ -208,7 +208,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli335 = 1
                     Button335.BackColor = Color.Gold
                 Else
@@ -282,7 +282,7 @@ Partial Public Class Form30
                 Label125.Text = FontDialog1.Font.Name
                 Label124.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli364 = 1
                     Button364.BackColor = Color.Gold
                 Else
@@ -291,7 +291,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli363 = 1
                     Button363.BackColor = Color.Gold
                 Else
@@ -361,7 +361,7 @@ Partial Public Class Form30
                 Label127.Text = FontDialog1.Font.Name
                 Label126.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli371 = 1
                     Button371.BackColor = Color.Gold
                 Else
@@ -370,7 +370,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli370 = 1
                     Button370.BackColor = Color.Gold
                 Else
@@ -440,7 +440,7 @@ Partial Public Class Form30
                 Label129.Text = FontDialog1.Font.Name
                 Label128.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli378 = 1
                     Button378.BackColor = Color.Gold
                 Else
@@ -449,7 +449,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli377 = 1
                     Button377.BackColor = Color.Gold
                 Else
@@ -518,7 +518,7 @@ Partial Public Class Form30
                 Label131.Text = FontDialog1.Font.Name
                 Label130.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli385 = 1
                     Button385.BackColor = Color.Gold
                 Else
@@ -527,7 +527,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli384 = 1
                     Button384.BackColor = Color.Gold
                 Else
@@ -597,7 +597,7 @@ Partial Public Class Form30
                 Label133.Text = FontDialog1.Font.Name
                 Label132.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli392 = 1
                     Button392.BackColor = Color.Gold
                 Else
@@ -606,7 +606,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli391 = 1
                     Button391.BackColor = Color.Gold
                 Else
@@ -675,7 +675,7 @@ Partial Public Class Form30
                 Label135.Text = FontDialog1.Font.Name
                 Label134.Text = FontDialog1.Font.Size
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli399 = 1
                     Button399.BackColor = Color.Gold
                 Else
@@ -684,7 +684,7 @@ Partial Public Class Form30
 
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli398 = 1
                     Button398.BackColor = Color.Gold
                 Else
