@@ -386,10 +386,9 @@ Partial Public Class Form30
                 Label169.Text() = FontDialog1.Font.Size
 
 
-                ' FontStyle is a flags enum, so ToString joins combined styles with commas, as in
-                ' "Bold, Italic". An exact match on "Bold" or "Italic" therefore fails for any
-                ' combination.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli453 = 1
                     Button453.BackColor = Color.Gold
                 Else
@@ -397,7 +396,7 @@ Partial Public Class Form30
                     Button453.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli452 = 1
                     Button452.BackColor = Color.Gold
                 Else
@@ -405,8 +404,8 @@ Partial Public Class Form30
                     Button452.BackColor = Color.Transparent
                 End If
 
-                ' This must come after the Bold and Italic checks. Both of those clear their
-                ' buttons for a combined style, and this step lights both again.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli453 = 1
                     Button453.BackColor = Color.Gold
@@ -466,7 +465,7 @@ Partial Public Class Form30
                 Label171.Text() = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli460 = 1
                     Button460.BackColor = Color.Gold
                 Else
@@ -474,7 +473,7 @@ Partial Public Class Form30
                     Button460.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli459 = 1
                     Button459.BackColor = Color.Gold
                 Else
@@ -537,7 +536,7 @@ Partial Public Class Form30
                 Label173.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli467 = 1
                     Button467.BackColor = Color.Gold
                 Else
@@ -545,7 +544,7 @@ Partial Public Class Form30
                     Button467.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli466 = 1
                     Button466.BackColor = Color.Gold
                 Else
@@ -608,7 +607,7 @@ Partial Public Class Form30
                 Label175.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli474 = 1
                     Button474.BackColor = Color.Gold
                 Else
@@ -616,7 +615,7 @@ Partial Public Class Form30
                     Button474.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli473 = 1
                     Button473.BackColor = Color.Gold
                 Else
@@ -679,7 +678,7 @@ Partial Public Class Form30
                 Label177.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli481 = 1
                     Button481.BackColor = Color.Gold
                 Else
@@ -687,7 +686,7 @@ Partial Public Class Form30
                     Button481.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli480 = 1
                     Button480.BackColor = Color.Gold
                 Else
@@ -750,7 +749,7 @@ Partial Public Class Form30
                 Label185.Text = FontDialog1.Font.Size
 
 
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli509 = 1
                     Button509.BackColor = Color.Gold
                 Else
@@ -758,7 +757,7 @@ Partial Public Class Form30
                     Button509.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli508 = 1
                     Button508.BackColor = Color.Gold
                 Else
