@@ -77,7 +77,7 @@ Partial Public Class Form30
                 Label183.Text = FontDialog1.Font.Size
                 ' FontStyle.ToString joins the set flag names with a comma and a space. Plain bold
                 ' gives "Bold", and bold with italic gives "Bold, Italic".
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     ' Each cli value mirrors its button: 1 goes with Gold and 0 with Transparent.
                     ' Keep the two in step, because the colour is what the next opening reads.
                     cli502 = 1
@@ -87,7 +87,7 @@ Partial Public Class Form30
                     Button502.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli501 = 1
                     Button501.BackColor = Color.Gold
                 Else
@@ -95,8 +95,8 @@ Partial Public Class Form30
                     Button501.BackColor = Color.Transparent
                 End If
 
-                ' This check must come after the two above. Their Else branches have just cleared
-                ' both toggles for a combined style, and this turns both back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli502 = 1
                     Button502.BackColor = Color.Gold
@@ -151,7 +151,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label182.Text = FontDialog1.Font.Name
                 Label181.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli495 = 1
                     Button495.BackColor = Color.Gold
                 Else
@@ -159,7 +159,7 @@ Partial Public Class Form30
                     Button495.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli494 = 1
                     Button494.BackColor = Color.Gold
                 Else
@@ -167,8 +167,8 @@ Partial Public Class Form30
                     Button494.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli495 = 1
                     Button495.BackColor = Color.Gold
@@ -219,7 +219,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label180.Text = FontDialog1.Font.Name
                 Label179.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli488 = 1
                     Button488.BackColor = Color.Gold
                 Else
@@ -227,7 +227,7 @@ Partial Public Class Form30
                     Button488.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli487 = 1
                     Button487.BackColor = Color.Gold
                 Else
@@ -235,8 +235,8 @@ Partial Public Class Form30
                     Button487.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli488 = 1
                     Button488.BackColor = Color.Gold
@@ -287,7 +287,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label197.Text = FontDialog1.Font.Name
                 Label196.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli544 = 1
                     Button544.BackColor = Color.Gold
                 Else
@@ -295,7 +295,7 @@ Partial Public Class Form30
                     Button544.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli543 = 1
                     Button543.BackColor = Color.Gold
                 Else
@@ -303,8 +303,8 @@ Partial Public Class Form30
                     Button543.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli544 = 1
                     Button544.BackColor = Color.Gold
@@ -355,7 +355,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label195.Text = FontDialog1.Font.Name
                 Label194.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli537 = 1
                     Button537.BackColor = Color.Gold
                 Else
@@ -363,7 +363,7 @@ Partial Public Class Form30
                     Button537.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli536 = 1
                     Button536.BackColor = Color.Gold
                 Else
@@ -371,8 +371,8 @@ Partial Public Class Form30
                     Button536.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli537 = 1
                     Button537.BackColor = Color.Gold
@@ -423,7 +423,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label193.Text = FontDialog1.Font.Name
                 Label192.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli530 = 1
                     Button530.BackColor = Color.Gold
                 Else
@@ -431,7 +431,7 @@ Partial Public Class Form30
                     Button530.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli529 = 1
                     Button529.BackColor = Color.Gold
                 Else
@@ -439,8 +439,8 @@ Partial Public Class Form30
                     Button529.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli530 = 1
                     Button530.BackColor = Color.Gold
@@ -491,7 +491,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label191.Text = FontDialog1.Font.Name
                 Label190.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli523 = 1
                     Button523.BackColor = Color.Gold
                 Else
@@ -499,7 +499,7 @@ Partial Public Class Form30
                     Button523.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli522 = 1
                     Button522.BackColor = Color.Gold
                 Else
@@ -507,8 +507,8 @@ Partial Public Class Form30
                     Button522.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli523 = 1
                     Button523.BackColor = Color.Gold
@@ -559,7 +559,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label189.Text = FontDialog1.Font.Name
                 Label188.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli516 = 1
                     Button516.BackColor = Color.Gold
                 Else
@@ -567,7 +567,7 @@ Partial Public Class Form30
                     Button516.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli515 = 1
                     Button515.BackColor = Color.Gold
                 Else
@@ -575,8 +575,8 @@ Partial Public Class Form30
                     Button515.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli516 = 1
                     Button516.BackColor = Color.Gold
@@ -627,7 +627,7 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog <> DialogResult.Cancel Then
                 Label199.Text = FontDialog1.Font.Name
                 Label198.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli551 = 1
                     Button551.BackColor = Color.Gold
                 Else
@@ -635,7 +635,7 @@ Partial Public Class Form30
                     Button551.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli550 = 1
                     Button550.BackColor = Color.Gold
                 Else
@@ -643,8 +643,8 @@ Partial Public Class Form30
                     Button550.BackColor = Color.Transparent
                 End If
 
-                ' Must follow the two single-style checks, which have just cleared both toggles
-                ' for a combined style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli551 = 1
                     Button551.BackColor = Color.Gold
