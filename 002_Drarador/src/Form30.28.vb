@@ -38,26 +38,24 @@ Partial Public Class Form30
                 ' The Single size becomes text in the current culture, so 10.5 becomes "10.5" or
                 ' "10,5". CSng at 24 reads it back under the same culture.
                 Label210.Text = FontDialog1.Font.Size
-                ' FontStyle is a flags enum, and ToString joins the set names with ", ". A font
-                ' that is both bold and italic therefore gives "Bold, Italic", which matches
-                ' neither this check nor the next one; the block at 45 handles that case.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli593 = 1
                     Button593.BackColor = Color.Gold
                 Else
                     cli593 = 0
                     Button593.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli592 = 1
                     Button592.BackColor = Color.Gold
                 Else
                     cli592 = 0
                     Button592.BackColor = Color.Transparent
                 End If
-                ' This block must come after the two single-style checks. For a "Bold, Italic"
-                ' font those checks have just cleared both toggles, and if this block ran first
-                ' its settings would be overwritten.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli593 = 1
                     Button593.BackColor = Color.Gold
@@ -109,22 +107,22 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> DialogResult.Cancel Then
                 Label141.Text = FontDialog1.Font.Name
                 Label140.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli414 = 1
                     Button414.BackColor = Color.Gold
                 Else
                     cli414 = 0
                     Button414.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli413 = 1
                     Button413.BackColor = Color.Gold
                 Else
                     cli413 = 0
                     Button413.BackColor = Color.Transparent
                 End If
-                ' This block must stay after the two checks above, which reset both toggles when
-                ' the style is "Bold, Italic".
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli414 = 1
                     Button414.BackColor = Color.Gold
