@@ -59,24 +59,24 @@ Partial Public Class Form30
                 ' The Single size is stored as text and read back with CSng on the next open. For
                 ' example, 10.5 round-trips through "10.5".
                 Me.Label18.Text = FontDialog1.Font.Size
-                ' The check compares the whole style string. A combined style such as "Bold,
-                ' Underline" does not equal "Bold", so Button4 is cleared in that case.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli4 = 1
                     Button4.BackColor = Color.Gold
                 Else
                     cli4 = 0
                     Button4.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli5 = 1
                     Button5.BackColor = Color.Gold
                 Else
                     cli5 = 0
                     Button5.BackColor = Color.Transparent
                 End If
-                ' This must come after the two single-style checks, which have just cleared both
-                ' flags for "Bold, Italic". It sets them back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli5 = 1
                     Button5.BackColor = Color.Gold
