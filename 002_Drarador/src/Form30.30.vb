@@ -117,25 +117,24 @@ Partial Public Class Form30
                 ' The size is stored as text, so 10.5 points becomes "10.5" and is parsed back by
                 ' CSng on the next open.
                 Label142.Text = CStr(FontDialog1.Font.Size)
-                ' These tests compare the FontStyle enum's ToString text. A combined style prints
-                ' as a comma-separated list such as "Bold, Italic", so it matches neither "Bold"
-                ' nor "Italic" alone.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+                ' other style flags (italic, underline, strikeout) it also has.
+                If FontDialog1.Font.Bold Then
                     cli421 = 1
                     Button421.BackColor = Color.Gold
                 Else
                     cli421 = 0
                     Button421.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli420 = 1
                     Button420.BackColor = Color.Gold
                 Else
                     cli420 = 0
                     Button420.BackColor = Color.Transparent
                 End If
-                ' This must come after the two single-style tests. For "Bold, Italic" both of
-                ' those tests switched their toggle off, and this block switches both back on.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli421 = 1
                     Button421.BackColor = Color.Gold
@@ -261,22 +260,22 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label152.Text = FontDialog1.Font.Name
                 Label151.Text = CStr(FontDialog1.Font.Size)
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli449 = 1
                     Button449.BackColor = Color.Gold
                 Else
                     cli449 = 0
                     Button449.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli448 = 1
                     Button448.BackColor = Color.Gold
                 Else
                     cli448 = 0
                     Button448.BackColor = Color.Transparent
                 End If
-                ' Runs after the single-style tests for the same reason as above: it restores both
-                ' toggles for a combined bold-italic style.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli449 = 1
                     Button449.BackColor = Color.Gold
@@ -326,22 +325,22 @@ Partial Public Class Form30
             If FontDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
                 Label146.Text = FontDialog1.Font.Name
                 Label145.Text = CStr(FontDialog1.Font.Size)
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli428 = 1
                     Button428.BackColor = Color.Gold
                 Else
                     cli428 = 0
                     Button428.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli427 = 1
                     Button427.BackColor = Color.Gold
                 Else
                     cli427 = 0
                     Button427.BackColor = Color.Transparent
                 End If
-                ' Restores both toggles for a combined bold-italic style after the single-style
-                ' tests have cleared them.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
                     cli428 = 1
                     Button428.BackColor = Color.Gold
