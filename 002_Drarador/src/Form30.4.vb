@@ -228,26 +228,24 @@ Partial Public Class Form30
             ' Only reached after OK, so the labels always hold the font the user confirmed.
             Label20.Text = FontDialog1.Font.Name
             Label13.Text = CStr(FontDialog1.Font.Size)
-            ' FontStyle is a flags enum, so ToString lists every set flag joined by ", ". Bold
-            ' alone gives "Bold", while Bold with Italic gives "Bold, Italic" and fails both of
-            ' the single-style tests.
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            ' The Bold and Italic flags are read one by one, so a bold font counts as bold whatever
+            ' other style flags (italic, underline, strikeout) it also has.
+            If FontDialog1.Font.Bold Then
                 cli9 = 1
                 Button9.BackColor = Color.Gold
             Else
                 cli9 = 0
                 Button9.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli8 = 1
                 Button8.BackColor = Color.Gold
             Else
                 cli8 = 0
                 Button8.BackColor = Color.Transparent
             End If
-            ' This must come after the Bold and Italic tests, because those tests have just
-            ' cleared both buttons for a combined style. Moving it earlier would let them undo
-            ' what it sets.
+            ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+            ' them again.
             If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
                 cli8 = 1
                 Button8.BackColor = Color.Gold
@@ -298,14 +296,14 @@ Partial Public Class Form30
             End If
             Label23.Text = FontDialog1.Font.Name
             Label22.Text = CStr(FontDialog1.Font.Size)
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli13 = 1
                 Button13.BackColor = Color.Gold
             Else
                 cli13 = 0
                 Button13.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli12 = 1
                 Button12.BackColor = Color.Gold
             Else
@@ -357,14 +355,14 @@ Partial Public Class Form30
             End If
             Label25.Text = FontDialog1.Font.Name
             Label24.Text = CStr(FontDialog1.Font.Size)
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli17 = 1
                 Button17.BackColor = Color.Gold
             Else
                 cli17 = 0
                 Button17.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli16 = 1
                 Button16.BackColor = Color.Gold
             Else
@@ -416,14 +414,14 @@ Partial Public Class Form30
             End If
             Label27.Text = FontDialog1.Font.Name
             Label26.Text = CStr(FontDialog1.Font.Size)
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli21 = 1
                 Button21.BackColor = Color.Gold
             Else
                 cli21 = 0
                 Button21.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli20 = 1
                 Button20.BackColor = Color.Gold
             Else
@@ -475,14 +473,14 @@ Partial Public Class Form30
             End If
             Label29.Text = FontDialog1.Font.Name
             Label28.Text = CStr(FontDialog1.Font.Size)
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli25 = 1
                 Button25.BackColor = Color.Gold
             Else
                 cli25 = 0
                 Button25.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli24 = 1
                 Button24.BackColor = Color.Gold
             Else
@@ -534,14 +532,14 @@ Partial Public Class Form30
             End If
             Label31.Text = FontDialog1.Font.Name
             Label30.Text = CStr(FontDialog1.Font.Size)
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli29 = 1
                 Button29.BackColor = Color.Gold
             Else
                 cli29 = 0
                 Button29.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli28 = 1
                 Button28.BackColor = Color.Gold
             Else
@@ -594,14 +592,14 @@ Partial Public Class Form30
             End If
             Label33.Text = FontDialog1.Font.Name
             Label32.Text = CStr(FontDialog1.Font.Size)
-            If FontDialog1.Font.Style.ToString() = "Bold" Then
+            If FontDialog1.Font.Bold Then
                 cli33 = 1
                 Button33.BackColor = Color.Gold
             Else
                 cli33 = 0
                 Button33.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Italic" Then
+            If FontDialog1.Font.Italic Then
                 cli32 = 1
                 Button32.BackColor = Color.Gold
             Else
