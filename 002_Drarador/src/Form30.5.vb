@@ -44,22 +44,22 @@ Partial Public Class Form30
                 ' "10,5"; CSng parses it back in the same culture on the next open.
                 Label34.Text = FontDialog1.Font.Size
                 'Bold,Italic,Underline etc
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli37 = 1
                     Button37.BackColor = System.Drawing.Color.Gold
                 Else
                     cli37 = 0
                     Button37.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli36 = 1
                     Button36.BackColor = System.Drawing.Color.Gold
                 Else
                     cli36 = 0
                     Button36.BackColor = System.Drawing.Color.Transparent
                 End If
-                ' This check must stay after the two above: for "Bold, Italic" both Else branches
-                ' have just cleared bold and italic, and this sets them again.
+                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
+                ' them again.
                 If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
                     cli36 = 1
                     Button36.BackColor = System.Drawing.Color.Gold
@@ -115,7 +115,7 @@ Partial Public Class Form30
                 Label37.Text = FontDialog1.Font.Name
                 Label36.Text = FontDialog1.Font.Size
                 'Bold,Italic,Underline etc
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli41 = 1
                     Button41.BackColor = System.Drawing.Color.Gold
                 Else
@@ -123,7 +123,7 @@ Partial Public Class Form30
                     Button41.BackColor = System.Drawing.Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli40 = 1
                     Button40.BackColor = System.Drawing.Color.Gold
                 Else
@@ -182,14 +182,14 @@ Partial Public Class Form30
                 Label39.Text = FontDialog1.Font.Name
                 Label38.Text = FontDialog1.Font.Size
                 'Bold,Italic,Underline etc
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli45 = 1
                     Button45.BackColor = System.Drawing.Color.Gold
                 Else
                     cli45 = 0
                     Button45.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli44 = 1
                     Button44.BackColor = System.Drawing.Color.Gold
                 Else
@@ -248,14 +248,14 @@ Partial Public Class Form30
                 Label41.Text = FontDialog1.Font.Name
                 Label40.Text = FontDialog1.Font.Size
                 'Bold,Italic,Underline etc
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli49 = 1
                     Button49.BackColor = System.Drawing.Color.Gold
                 Else
                     cli49 = 0
                     Button49.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli48 = 1
                     Button48.BackColor = System.Drawing.Color.Gold
                 Else
@@ -314,14 +314,14 @@ Partial Public Class Form30
                 Label43.Text = FontDialog1.Font.Name
                 Label42.Text = FontDialog1.Font.Size
                 'Bold,Italic,Underline etc
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli53 = 1
                     Button53.BackColor = System.Drawing.Color.Gold
                 Else
                     cli53 = 0
                     Button53.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli52 = 1
                     Button52.BackColor = System.Drawing.Color.Gold
                 Else
@@ -380,14 +380,14 @@ Partial Public Class Form30
                 Label45.Text = FontDialog1.Font.Name
                 Label44.Text = FontDialog1.Font.Size
                 'Bold,Italic,Underline etc
-                If FontDialog1.Font.Style.ToString() = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     cli57 = 1
                     Button57.BackColor = System.Drawing.Color.Gold
                 Else
                     cli57 = 0
                     Button57.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Italic" Then
+                If FontDialog1.Font.Italic Then
                     cli56 = 1
                     Button56.BackColor = System.Drawing.Color.Gold
                 Else
