@@ -409,9 +409,9 @@ Partial Public Class Form72
                 ' The size goes back as text and is read again as the starting size on the next
                 ' open.
                 Label5.Text = FontDialog1.Font.Size
-                ' Only a style of exactly Bold counts. Bold plus Italic gives "Bold, Italic", so
-                ' bas157 becomes "0" and the button turns transparent.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' A bold font counts as bold whatever other style flags it has, so bas157 becomes
+                ' "1" and the button turns gold.
+                If FontDialog1.Font.Bold Then
                     bas157 = "1"
                     Button105.BackColor = Color.Gold
                 Else
@@ -459,8 +459,8 @@ Partial Public Class Form72
             Else
                 Label13.Text = FontDialog1.Font.Name
                 Label11.Text = FontDialog1.Font.Size
-                ' Bold combined with another style does not count as bold, so bas158 becomes "0".
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' A bold font counts as bold whatever other style flags it has.
+                If FontDialog1.Font.Bold Then
                     bas158 = "1"
                     Button2.BackColor = Color.Gold
                 Else
