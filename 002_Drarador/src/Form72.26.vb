@@ -233,10 +233,9 @@ Partial Class Form72
                 ' The Single size is stored as label text and is read back with CSng on the next
                 ' open, e.g. 10.5 is stored as "10.5".
                 Label135.Text = FontDialog1.Font.Size
-                ' Only a style of exactly Bold counts. Bold with italic gives "Bold, Italic" and
-                ' is stored as not bold. Italic, underline and strikeout are never kept; only
-                ' name, size and the bold flag are written back.
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                ' A bold font counts as bold whatever other style flags it has. Italic, underline
+                ' and strikeout are never kept; only name, size and the bold flag are written back.
+                If FontDialog1.Font.Bold Then
                     bas228 = "1"
                     Button3.BackColor = Color.Gold
                 Else
@@ -286,7 +285,7 @@ Partial Class Form72
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label155.Text = FontDialog1.Font.Name
                 Label150.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     bas231 = "1"
                     Button5.BackColor = Color.Gold
                 Else
@@ -322,7 +321,7 @@ Partial Class Form72
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label276.Text = FontDialog1.Font.Name
                 Label282.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     bas768 = "1"
                     Button16.BackColor = Color.Gold
                 Else
@@ -378,7 +377,7 @@ Partial Class Form72
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label164.Text = FontDialog1.Font.Name
                 Label163.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     bas234 = "1"
                     Button7.BackColor = Color.Gold
                 Else
@@ -424,7 +423,7 @@ Partial Class Form72
             If FontDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 Label166.Text = FontDialog1.Font.Name
                 Label165.Text = FontDialog1.Font.Size
-                If FontDialog1.Font.Style.ToString = "Bold" Then
+                If FontDialog1.Font.Bold Then
                     bas237 = "1"
                     Button9.BackColor = Color.Gold
                 Else
