@@ -208,6 +208,7 @@ Public Class Form237
                     If bba > 0 Then
 
                         updatee(bba)
+                        lod_card(bba)
                         ListView2.Items.Clear()
                         strSQL1 = "select * from libraa22 order by taa01 "
                         data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
@@ -269,8 +270,8 @@ Public Class Form237
 
     ''' <summary>
     ''' Inserts positionally, so the table's written columns must match the order of the twenty
-    ''' values. Each Nothing is sent as an empty string. Failures are shown in a message box and not
-    ''' rethrown, so callers carry on and still report success.
+    ''' values. Each Nothing is sent as an empty string. Failures are shown in a message box and then
+    ''' rethrown, so callers skip their success steps.
     ''' </summary>
     Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String)
         oCmd = New SqlCommand
@@ -288,19 +289,21 @@ Public Class Form237
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     ''' <summary>
-    ''' Rewrites the group by deleting every row with this number and inserting it again with the
-    ''' current user_name and dtt1. When the name has changed, every treetable1 row whose trem65
+    ''' Rewrites the group by inserting it again under this number with the current user_name and
+    ''' dtt1 and then deleting the loaded row by its serial, so a failed insert keeps the loaded row
+    ''' and its error is passed on. When the name has changed, every treetable1 row whose trem65
     ''' holds the old name is given the new one, one row per serial.
     ''' </summary>
     Sub updatee(ByVal t1 As Integer)
         Try
-            delet_record1("libraa22", "taa01", t1)
             insert_record001("libraa22", t1, dtt1, user_name, TextBox1.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            delet_record1("libraa22", "serial", sertt_lode)
 
             If old_num179 <> TextBox1.Text.Trim Then
 
@@ -320,7 +323,7 @@ Public Class Form237
 
             MsgBox("تم تعديل البطاقة بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4211")
+            Throw
         End Try
     End Sub
     Sub update_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
