@@ -113,7 +113,7 @@ Partial Public Class Form16
                     TextBox1.Text = data_rw.Item("trea13")
                 End If
 
-                query1 = "select * from bchek where acount = @acount"
+                query1 = "select * from bchek where acount = @acount order by bdate asc"
                 data_adapter1 = New SqlDataAdapter(query1, CSUD)
                 data_adapter1.SelectCommand.Parameters.AddWithValue("@acount", TextBox1.Text.Trim)
                 data_set1 = New DataSet
