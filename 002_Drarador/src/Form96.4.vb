@@ -180,7 +180,7 @@ Partial Public Class Form96
                     TextBox1.Text = data_rw.Item("trea13")
                 End If
 
-                query1 = "select * from bchek where acount = @acount"
+                query1 = "select * from bchek where acount = @acount order by bdate asc"
                 data_adapter1 = New SqlDataAdapter(query1, CSUD)
                 data_adapter1.SelectCommand.Parameters.AddWithValue("@acount", TextBox1.Text.Trim)
                 data_set1 = New DataSet
@@ -325,7 +325,7 @@ Partial Public Class Form96
 
             ListBox2.Visible = False
 
-            query1 = "select * from bchek where acount = @acount"
+            query1 = "select * from bchek where acount = @acount order by bdate asc"
             data_adapter1 = New SqlDataAdapter(query1, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@acount", TextBox1.Text.Trim())
             data_set1 = New DataSet
@@ -338,7 +338,7 @@ Partial Public Class Form96
                 Label21.Text = ""
 
             Else
-                ' Takes the last row in the order the query returns them. With no bchek row, the
+                ' Takes the last row by bdate, the latest reconciliation. With no bchek row, the
                 ' labels are cleared and CheckBox1 is left as it is.
                 data_row1 = data_set1.Tables(0).Rows(kk1)
 
@@ -405,7 +405,7 @@ Partial Public Class Form96
             Dim data_set1 As New DataSet()
             Dim data_row1 As DataRow
             Dim queryaa As String
-            queryaa = "select * from bchek WHERE acount = @acount"
+            queryaa = "select * from bchek WHERE acount = @acount order by bdate asc"
             Dim data_adapter1 As New SqlDataAdapter(queryaa, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@acount", TextBox1.Text.Trim())
             data_set1 = New DataSet
