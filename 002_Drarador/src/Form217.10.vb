@@ -356,6 +356,7 @@ Partial Public Class Form217
             data_adapter4.Fill(data_set4) : kl4 = data_set4.Tables(0).Rows.Count - 1
             ' Only exactly one matching row uses the stored picture. With zero or several rows the
             ' code falls back to wph.jpg under pp1.
+            Dim oldImage As Image = PictureBox1.Image
             If kl4 = 0 Then
                 Dim rowData() As Byte = DirectCast(data_set4.Tables(0).Rows(kl4)("photo"), Byte())
                 ' The stream is left open because an Image made by Image.FromStream needs its
@@ -363,8 +364,9 @@ Partial Public Class Form217
                 Dim ms As New MemoryStream(rowData)
                 PictureBox1.Image = Image.FromStream(ms)
             ElseIf kl4 <> 0 Then
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Dim MS1 As New System.IO.MemoryStream
             ' The image is saved in its own RawFormat, so a stored JPEG stays JPEG.
             PictureBox1.Image.Save(MS1, PictureBox1.Image.RawFormat)
