@@ -364,7 +364,7 @@ Partial Public Class Form217
                                         DataGridView1.Rows(uu).Cells("Column7").Value = get_mmed(DataGridView1.Rows(uu).Cells("Column1").Value, datese, 2)
                                         DataGridView1.Rows(uu).Cells("Column8").Value = DataGridView1.Rows(uu).Cells("Column7").Value * DataGridView1.Rows(uu).Cells("Column3").Value
                                         If BAS614 = 1 Then
-                                            chek_date_ex(barc1)
+                                            chek_date_ex(DataGridView1.Rows(uu).Cells("Column1").Value.ToString)
                                             If Format(DataGridView1.Rows(uu).Cells("Column17").Value, "yyyy/MM/dd") = Format(Date.Now, "yyyy/MM/dd") Then
                                                 DataGridView1.Rows(uu).Cells("Column17").Value = now_date_exp
                                             End If
@@ -448,7 +448,7 @@ Partial Public Class Form217
                                                 DataGridView1.Rows(uu).Cells("Column7").Value = get_mmed(DataGridView1.Rows(uu).Cells("Column1").Value, datese, 2)
                                                 DataGridView1.Rows(uu).Cells("Column8").Value = DataGridView1.Rows(uu).Cells("Column7").Value * DataGridView1.Rows(uu).Cells("Column3").Value
                                                 If BAS614 = 1 Then
-                                                    chek_date_ex(barc1)
+                                                    chek_date_ex(DataGridView1.Rows(uu).Cells("Column1").Value.ToString)
                                                     If Format(DataGridView1.Rows(uu).Cells("Column17").Value, "yyyy/MM/dd") = Format(Date.Now, "yyyy/MM/dd") Then
                                                         DataGridView1.Rows(uu).Cells("Column17").Value = now_date_exp
                                                     End If
@@ -521,7 +521,7 @@ Partial Public Class Form217
                                                         DataGridView1.Rows(uu).Cells("Column7").Value = get_mmed(DataGridView1.Rows(uu).Cells("Column1").Value, datese, 2)
                                                         DataGridView1.Rows(uu).Cells("Column8").Value = DataGridView1.Rows(uu).Cells("Column7").Value * DataGridView1.Rows(uu).Cells("Column3").Value
                                                         If BAS614 = 1 Then
-                                                            chek_date_ex(barc1)
+                                                            chek_date_ex(DataGridView1.Rows(uu).Cells("Column1").Value.ToString)
                                                             If Format(DataGridView1.Rows(uu).Cells("Column17").Value, "yyyy/MM/dd") = Format(Date.Now, "yyyy/MM/dd") Then
                                                                 DataGridView1.Rows(uu).Cells("Column17").Value = now_date_exp
                                                             End If
@@ -633,9 +633,8 @@ Partial Public Class Form217
                                 DataGridView1.Rows(uu).Cells("Column7").Value = get_mmed(DataGridView1.Rows(uu).Cells("Column1").Value, datese, 2)
                                 DataGridView1.Rows(uu).Cells("Column8").Value = DataGridView1.Rows(uu).Cells("Column7").Value * DataGridView1.Rows(uu).Cells("Column3").Value
                                 If BAS614 = 1 Then
-                                    ' barc1 still holds the code cell value read before this
-                                    ' lookup, not the mnumber just written to Column1.
-                                    chek_date_ex(barc1)
+                                    ' Column1 now holds the code of the item just filled in.
+                                    chek_date_ex(DataGridView1.Rows(uu).Cells("Column1").Value.ToString)
                                     If Format(DataGridView1.Rows(uu).Cells("Column17").Value, "yyyy/MM/dd") = Format(Date.Now, "yyyy/MM/dd") Then
                                         DataGridView1.Rows(uu).Cells("Column17").Value = now_date_exp
                                     End If
@@ -725,7 +724,7 @@ Partial Public Class Form217
                                     DataGridView1.Rows(uu).Cells("Column7").Value = get_mmed(DataGridView1.Rows(uu).Cells("Column1").Value, datese, 2)
                                     DataGridView1.Rows(uu).Cells("Column8").Value = DataGridView1.Rows(uu).Cells("Column7").Value * DataGridView1.Rows(uu).Cells("Column3").Value
                                     If BAS614 = 1 Then
-                                        chek_date_ex(barc1)
+                                        chek_date_ex(DataGridView1.Rows(uu).Cells("Column1").Value.ToString)
                                         If Format(DataGridView1.Rows(uu).Cells("Column17").Value, "yyyy/MM/dd") = Format(Date.Now, "yyyy/MM/dd") Then
                                             DataGridView1.Rows(uu).Cells("Column17").Value = now_date_exp
                                         End If
