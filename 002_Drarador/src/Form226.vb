@@ -18,8 +18,8 @@ Public Class Form226
     Dim item As ListViewItem
     Dim kk5, kk4, kk3, kk2, kk1 As Integer
     ''' <summary>
-    ''' chdate is set only when the 15, 30 or 60-day option is checked. With show-all checked it
-    ''' keeps the value from the previous request.
+    ''' chdate is set to a cutoff only when the 15, 30 or 60-day option is checked. With show-all
+    ''' checked it is emptied, so no earlier cutoff is carried over.
     ''' </summary>
     Dim strtdate, enddate, chdate As String
 
@@ -359,13 +359,15 @@ Public Class Form226
             ds4 = New DataSet
             da4.Fill(ds4)
             Dim photo_count As Integer = ds4.Tables(0).Rows.Count - 1
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             If photo_count = 0 Then
                 Dim imageAsBytes4 As Byte() = DirectCast(ds4.Tables(0).Rows(photo_count)("photo"), Byte())
                 Dim ms3 As New System.IO.MemoryStream(imageAsBytes4)
                 PictureBox1.Image = System.Drawing.Image.FromStream(ms3)
             Else
-                PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Dim ms1 As New System.IO.MemoryStream()
             ' Both image sources pass through PictureBox1, so each is written back in its own
@@ -420,6 +422,8 @@ Public Class Form226
                 dtp1.Value = Now
                 dtp1.Value = dtp1.Value.AddDays(-60)
                 chdate = Format(dtp1.Value, "yyyy/MM/dd")
+            Else
+                chdate = ""
             End If
             DataGridView2.Rows.Clear()
             ' When a code is given, the SQL has no taa06 condition. Recency is applied later in
@@ -430,11 +434,11 @@ Public Class Form226
                     If ComboBoxEx3.Text = "عرض الكل" Then
                         strSQL2 = "select * from libraa31 where taa22 ='IN' and taa28 =@maincode and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='IN' and taa26=@country and taa28 =@maincode and taa14 =@conntype and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 ='IN' and taa28 =@maincode and taa14 =@conntype and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
                     End If
                 Else
                     If ComboBoxEx3.Text = "عرض الكل" Then
-                        strSQL2 = "select * from libraa31 where taa22 ='IN' and taa28 =@maincode and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 ='IN' and taa26=@country and taa28 =@maincode and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
                     Else
                         strSQL2 = "select * from libraa31 where taa22 ='IN' and taa26=@country and taa28 =@maincode and taa14=@conntype and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
                     End If
@@ -445,7 +449,7 @@ Public Class Form226
                     If ComboBoxEx3.Text = "عرض الكل" Then
                         strSQL2 = "select * from libraa31 where taa22 ='IN' and taa02 =@code and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
                     Else
-                        strSQL2 = "select * from libraa31 where taa22 ='IN' and taa26=@country and taa02 =@code and taa14 =@conntype and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
+                        strSQL2 = "select * from libraa31 where taa22 ='IN' and taa02 =@code and taa14 =@conntype and taa23 <=@enddate order by taa02 ASC,taa09 ASC,taa06 DESC"
                     End If
                 Else
                     If ComboBoxEx3.Text = "عرض الكل" Then
