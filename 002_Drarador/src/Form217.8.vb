@@ -83,11 +83,9 @@ Partial Public Class Form217
 
                     kk3 = data_set3.Tables(0).Rows.Count - 1
 
-                    ' Item fields are read only when exactly one item matches. With no match or
-                    ' several matches, uprice_t, sub2, sub3 and uprice keep the values from the
-                    ' last row that matched. Before any match, uprice_t is Nothing, and the insert
-                    ' methods store that as "".
-                    If kk3 = 0 Then
+                    ' Item fields are read from the last matching item. With no match the item
+                    ' name uprice_t is emptied, so the previous line's name is not reused.
+                    If kk3 >= 0 Then
                         data_row3 = data_set3.Tables(0).Rows(kk3)
 
 
@@ -117,6 +115,8 @@ Partial Public Class Form217
                         ' e.g. "12.5kg" gives 12.5 and "abc" gives 0.
                         uprice = CDec(Val(data_row3.Item("trem35")))
 
+                    Else
+                        uprice_t = ""
                     End If
 
                     Sppr(i, cr11)
