@@ -80,9 +80,10 @@ Partial Public Class Form115
             If e.KeyChar = Chr(13) Then
                 Dim r As Integer
                 ' When KeyPress arrives, Enter has already moved the current cell down a row, so
-                ' the row above is ticked. On the first row r is -1 and Rows(-1) throws; the outer
-                ' Catch then drops the key press.
+                ' the row above is ticked. With a single row Enter does not move, so an index of
+                ' -1 takes row 0.
                 Try : r = DataGridView2.CurrentRow.Index.ToString - 1 : Catch ERR As Exception : r = 0 : End Try
+                If r < 0 Then r = 0
                 DataGridView2.Rows(r).Cells(0).Value = True
                 Button1_Click(sender, e)
 
