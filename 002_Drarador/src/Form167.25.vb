@@ -386,6 +386,7 @@ Partial Public Class Form167
                     ' Unlike the double-click handler, this marks the row one above the current
                     ' row index.
                     u1 = DataGridView2.CurrentRow.Index.ToString - 1
+                    If u1 < 0 Then u1 = 0
                 Catch ex As Exception
                     u1 = 0
                 End Try
