@@ -359,9 +359,10 @@ Partial Public Class Form241
                 Dim xx As Integer
                 Try
                     ' Taking index - 1 assumes Enter has already moved the current row down. With
-                    ' no current row, 0 is used. From row 0 the index is -1, and the outer handler
-                    ' swallows the error.
+                    ' no current row, 0 is used. With a single row Enter does not move, so an
+                    ' index of -1 takes row 0.
                     xx = DataGridView2.CurrentRow.Index.ToString - 1
+                    If xx < 0 Then xx = 0
                 Catch ex As Exception
                     xx = 0
                 End Try
