@@ -145,6 +145,7 @@ Partial Public Class Form251
                     ' One is taken off because the grid has already moved its current row down on
                     ' Enter when KeyPress is raised.
                     rrt = DataGridView2.CurrentRow.Index.ToString() - 1
+                    If rrt < 0 Then rrt = 0
                 Catch ex As Exception
                     rrt = "0"
                 End Try
