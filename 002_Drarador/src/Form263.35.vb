@@ -132,6 +132,7 @@ Partial Public Class Form263
                 Dim kooo As Integer
                 Try
                     kooo = DataGridView2.CurrentRow.Index.ToString - 1
+                    If kooo < 0 Then kooo = 0
                 Catch ex As Exception
                     kooo = "0"
                 End Try
