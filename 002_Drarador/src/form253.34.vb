@@ -114,10 +114,10 @@ Partial Public Class form253
             If e.KeyChar = Chr(13) Then
                 Dim d As Integer
                 Try
-                    ' This marks the row above CurrentRow. If the first row is current, the index
-                    ' is -1, Rows throws, and the outer Catch ends the handler without calling
-                    ' Button1_Click.
+                    ' This marks the row above CurrentRow. With a single row Enter does not
+                    ' move, so an index of -1 takes row 0.
                     d = DataGridView2.CurrentRow.Index.ToString - 1
+                    If d < 0 Then d = 0
                 Catch tt As Exception
                     Dim ms As Exception = tt
                     d = "0"
