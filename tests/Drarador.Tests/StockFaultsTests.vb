@@ -36,6 +36,55 @@ Public Class StockFaultsTests
         Assert.Equal(1.0, Val(CStr(Moves(made(1)).Single(Function(r) CStr(r("bkind")) = "تصنيع إدخال")("a_in"))))
     End Sub
 
+    ' Invoices > goods-out invoice (Form217): Enter on the only item the search panel found puts that item into the
+    ' invoice's line.
+    <Fact>
+    Public Sub EnterOnTheOnlyFoundItemFillsTheGoodsOutLine()
+        Dim f = Company()
+        Dim acc = Account(f, "3608", "اخراج مواد ب36")
+        Item(f, "I36X1", "فرجار ب36", acc)
+        Dim was = bas656
+        bas656 = If(bas656 = "", acc, bas656)
+        Try
+            WithScreens(Sub(boxes)
+                            Dim g = CType(Opened("Form217", Sub() ProgramFixture.ClickMenu(f, "ButtonItem102")), Form217)
+                            g.RadioButton6.Checked = True
+                            g.Panel3.Visible = True
+                            g.TextBox10.Text = "فرجار ب36"
+                            Application.DoEvents()
+                            Assert.True(g.DataGridView2.Rows.Count = 1, String.Join(" | ", boxes.Texts))
+                            g.DataGridView2.CurrentCell = g.DataGridView2.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                            Raise(g.DataGridView2, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                            Assert.True("I36X1" = CStr(g.DataGridView1.Rows(0).Cells("Column1").Value), String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            bas656 = was
+        End Try
+    End Sub
+
+    ' Invoices > goods-out invoice (Form217): the account picked in the suggestion list is in the account box once the
+    ' list is left, and typing in the box again lists suggestions again.
+    <Fact>
+    Public Sub TheAccountPickedInTheGoodsOutListIsKept()
+        Dim f = Company()
+        Dim acc = {Account(f, "3609", "كلفة مباشرة ب36"), Account(f, "3610", "كلفة صيانة ب36")}
+        Dim was = bas656
+        bas656 = If(bas656 = "", acc(0), bas656)
+        Try
+            WithScreens(Sub(boxes)
+                            Dim g = CType(Opened("Form217", Sub() ProgramFixture.ClickMenu(f, "ButtonItem102")), Form217)
+                            g.TextBox2.Text = "كلفة"
+                            g.ListBox2.SelectedItem = acc(0)
+                            Raise(g.ListBox2, "OnLeave", EventArgs.Empty)
+                            Assert.Equal(acc(0), g.TextBox2.Text)
+                            g.TextBox2.Text = "كلفة صيانة"
+                            Assert.Equal({acc(1)}, g.ListBox2.Items.Cast(Of String)().ToArray())
+                        End Sub)
+        Finally
+            bas656 = was
+        End Try
+    End Sub
+
     ' Invoices > goods-in invoice (Form177): an invoice brought back by its number shows its two accounts where they
     ' were typed, the price in the price column and the total saved.
     <Fact>
