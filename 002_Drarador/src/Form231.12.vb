@@ -9,7 +9,9 @@ Partial Public Class Form231
         pht = pp1 + "wph.jpg"
         ' Image.FromFile keeps wph.jpg locked until the image is disposed. picok "n" marks that no
         ' user picture has been chosen.
+        Dim oldImage As Image = PictureBox3.Image
         PictureBox3.Image = (Image.FromFile(pht))
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         picok = "n"
     End Sub
 
@@ -188,7 +190,6 @@ Partial Public Class Form231
             ' umatd = 0 means the user has no delete right, so the procedure stops before any
             ' confirmation is shown.
             If umatd = 0 Then
-                MsgBox("عذراً أنت لاتملك صلاحية الحذف", MsgBoxStyle.OkOnly + MsgBoxStyle.Information + MsgBoxStyle.ApplicationModal + MsgBoxStyle.MsgBoxRight, "تنبيه")
                 If close_lan = 1 Then
                     MsgBox("عذراً أنت لاتملك صلاحية الحذف", MsgBoxStyle.OkOnly + MsgBoxStyle.Information + MsgBoxStyle.ApplicationModal + MsgBoxStyle.MsgBoxRight, "تنبيه")
                 ElseIf close_lan = 2 Then
@@ -356,11 +357,8 @@ Partial Public Class Form231
                 Exit Sub
             End If
 
-            ' The audit entry is written before the invoice check below, so it is also written
-            ' when that check refuses the deletion.
-            Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "دليل المواد", "Materials tree", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "مادة", "", "", data_row11("mnumber"), data_row11("mname"), "", "", "", "", "")
             ' The per-material table is checked only for these kinds. For any other kind, nothing
-            ' after the audit entry runs.
+            ' is deleted and no audit entry is written.
             If ch = 1 Or ch = 4 Or ch = 5 Or ch = 6 Or ch = 7 Then
 
                 ' The table name comes from applying Modify_table three times to the material key.
@@ -377,6 +375,8 @@ Partial Public Class Form231
                 ' An empty per-material table means there are no invoice rows, and only then is
                 ' the material removed.
                 If kk10 < 0 Then
+                    ' The audit entry is written only once the invoice check allows the deletion.
+                    Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "دليل المواد", "Materials tree", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "مادة", "", "", data_row11("mnumber"), data_row11("mname"), "", "", "", "", "")
                     ' The parent key (mprime) is read before the tree row is deleted, because
                     ' afterwards it can no longer be looked up.
                     query1 = "select * from treetable1 where mcom = @mat"
