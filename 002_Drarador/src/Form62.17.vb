@@ -7,7 +7,9 @@ Partial Public Class Form62
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         pht = pp1 & "wph.jpg"
+        Dim oldImage As Image = PictureBox3.Image
         PictureBox3.Image = Image.FromFile(pht)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         picok = "n"
     End Sub
 
@@ -201,7 +203,6 @@ Partial Public Class Form62
 
         Try
             If umatd = 0 Then
-                MsgBox("عذراً أنت لاتملك صلاحية الحذف", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                 If close_lan = "1" Then
                     MsgBox("عذراً أنت لاتملك صلاحية الحذف", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                 ElseIf close_lan = "2" Then
@@ -398,10 +399,8 @@ Partial Public Class Form62
                 Exit Sub
             End If
 
-            Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "دليل المواد", "Materials tree", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "مادة", "", "", data_row11("mnumber"), data_row11("mname"), "", "", "", "", "")
-
-            ' Only card types 1, 4, 5, 6 and 7 have a table of their own. Other types get the log
-            ' entry and nothing more.
+            ' Only card types 1, 4, 5, 6 and 7 have a table of their own. Other types get nothing,
+            ' not even the log entry.
             If ch = 1 Or ch = 4 Or ch = 5 Or ch = 6 Or ch = 7 Then
                 name2 = Modify_table(selected_mat)
                 name2 = Modify_table(name2)
@@ -416,6 +415,7 @@ Partial Public Class Form62
                 ' Any row in the material's table blocks the deletion. Dependent rows are removed
                 ' only when that table is empty.
                 If kk10 < 0 Then
+                    Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "دليل المواد", "Materials tree", reselw, rsbar, "", Drarador_PC_Name, Drarador_IP_Address, tarkhname, "مادة", "", "", data_row11("mnumber"), data_row11("mname"), "", "", "", "", "")
 
                     query1 = "select * from treetable1 where mcom = @mat"
                     data_adapter1 = New SqlClient.SqlDataAdapter(query1, CSUD)
