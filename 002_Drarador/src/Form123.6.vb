@@ -161,12 +161,12 @@ Partial Public Class Form123
         Next
     End Sub
     Sub select_node1(ByVal n As TreeNode, ByVal t1 As String)
-        ' NFI is written on every visit, so only the most recently visited node decides whether
-        ' the loops stop.
+        ' A match returns at once, before its children can reset NFI, so the loops stop there.
         If n.Text = t1 Then
             TreeView1.SelectedNode = n
             TreeView1.SelectedNode.Expand()
             NFI = 1
+            Exit Sub
         Else
             NFI = 0
         End If
