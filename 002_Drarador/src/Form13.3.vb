@@ -164,6 +164,7 @@ Partial Public Class Form13
             TreeView1.SelectedNode = n
             TreeView1.SelectedNode.Expand()
             NFI = 1
+            Exit Sub
         Else
             NFI = 0
         End If
