@@ -49,9 +49,9 @@ Partial Public Class Form62
         coloring_rows_DataGridView(DataGridView5)
     End Sub
     Private Sub DataGridView5_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles DataGridView5.RowsRemoved
-        ' This steps row_bar_d5 back once per event, never below -1, the value for no filled row.
-        row_bar_d5 = row_bar_d5 - 1
-        If row_bar_d5 < -1 Then row_bar_d5 = -1
+        ' This steps row_bar_d5 back by the removed rows at or above it, never below -1, the value
+        ' for no filled row.
+        If e.RowIndex <= row_bar_d5 Then row_bar_d5 -= Math.Min(e.RowCount, row_bar_d5 - e.RowIndex + 1)
         AutoNumberDataGridRows2(DataGridView5)
         coloring_rows_DataGridView(DataGridView5)
     End Sub
@@ -253,8 +253,8 @@ Partial Public Class Form62
             If cr11 > -1 Then
                 For rr = 0 To list88.Items.Count - 1 Step 1
                     aa3 = CInt(list88.Items(rr).ToString)
-                    ' Each RemoveAt raises RowsRemoved, which lowers row_bar_d5 and renumbers the
-                    ' grid.
+                    ' Each RemoveAt raises RowsRemoved, which lowers row_bar_d5 for a row at or
+                    ' above it and renumbers the grid.
                     DataGridView5.Rows.RemoveAt(aa3)
                 Next
             End If
