@@ -377,7 +377,7 @@ Partial Public Class Form231
                 kk2 = data_set2.Tables(0).Rows.Count - 1
 
                 Dim tem As String, tem3 As String
-                ' A row is skipped only when its taa02 equals the previous row's. ComboBox11 and
+                ' A row is skipped when ComboBox11 already holds its taa02. ComboBox11 and
                 ' ComboBox12 always gain an item together, so index i in one pairs with index i in
                 ' the other.
                 For row_index As Integer = 0 To kk2
@@ -389,7 +389,7 @@ Partial Public Class Form231
                         tem3 = tem
                     Else
                         tem = data_row2("taa02")
-                        If tem <> tem3 Then
+                        If Not ComboBox11.Items.Contains(tem) Then
                             ComboBox11.Items.Add(tem)
                             ComboBox12.Items.Add(data_row2("taa06"))
                             tem3 = tem
