@@ -364,8 +364,7 @@ Partial Public Class Form62
                 data_adapter2.Fill(data_set2)
                 kk2 = data_set2.Tables(0).Rows.Count - 1
                 Dim old_st As String
-                ' The query sets no order. Only a taa02 equal to the one just before it is
-                ' skipped, so equal values that come apart are listed again.
+                ' The query sets no order, so a taa02 is skipped when ComboBox11 already holds it.
                 For k As Integer = 0 To kk2
                     data_row2 = data_set2.Tables(0).Rows(k)
                     Dim replce2 As String
@@ -379,7 +378,7 @@ Partial Public Class Form62
                     Else
 
                         replce2 = data_row2("taa02")
-                        If replce2 <> old_st Then
+                        If Not ComboBox11.Items.Contains(replce2) Then
                             ComboBox11.Items.Add(replce2)
                             ComboBox12.Items.Add(data_row2("taa06"))
                             old_st = replce2
