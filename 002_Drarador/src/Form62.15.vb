@@ -240,7 +240,9 @@ Partial Public Class Form62
                 picok = OpenFileDialog1.FileName
                 pth3 = OpenFileDialog1.FileName
                 ' Image.FromFile keeps the file open for as long as the image is alive.
+                Dim oldImage As System.Drawing.Image = Me.PictureBox3.Image
                 Me.PictureBox3.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' pth66 is set to 1 only after a picture has loaded without error.
                 pth66 = 1
             End If
