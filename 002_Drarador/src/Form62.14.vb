@@ -425,6 +425,7 @@ Partial Public Class Form62
                         Dim mcah, tot, c As Decimal
                         Dim unit1, unit2, unit3, qu, tbl As String
                         Dim sub1, sub2 As Decimal
+                        Dim sel_row As DataRow = data_row11
                         query3 = "select * from drarador009 where taa01 = @taa01"
                         data_adapter3 = New SqlClient.SqlDataAdapter(query3, CSUD)
                         data_adapter3.SelectCommand.Parameters.AddWithValue("@taa01", selected_mat)
@@ -485,8 +486,10 @@ Partial Public Class Form62
                             ' Cost per chosen unit: unit1 takes the last mmed as it is, unit2
                             ' multiplies it by sub1 and unit3 by sub2. With mmed 2 and sub1 12, a
                             ' row in unit2 costs 24. A unit matching none of the three leaves
-                            ' Column18 empty, which Val reads as 0.
-                            If qu = unit1 Then
+                            ' Column18 empty, which Val reads as 0, and so does a component not
+                            ' found in treetable1.
+                            If kk11 < 0 Then
+                            ElseIf qu = unit1 Then
                                 DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c.ToString(countn))
                             ElseIf qu = unit2 Then
                                 DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c * sub1)
@@ -507,6 +510,7 @@ Partial Public Class Form62
                             tot += Val(DataGridView2.Rows(j).Cells("Column17").Value)
 
                         Next
+                        data_row11 = sel_row
 
                         Label102.Text = CDbl(mcah.ToString(countn))
                         Label97.Text = CDbl(tot.ToString(countn))
