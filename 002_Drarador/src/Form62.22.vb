@@ -162,6 +162,7 @@ Partial Public Class Form62
                         ' The unit chosen follows the field that matched: mnumber selects unite1,
                         ' trem10 selects unite2 and trem11 selects unite3. Exact matches leave the
                         ' typed code in column 0.
+                        cell.Items.Clear()
                         cell.Items.Add(data_row1("unite1"))
                         cell.Items.Add(data_row1("unite2"))
                         cell.Items.Add(data_row1("unite3"))
@@ -203,6 +204,7 @@ Partial Public Class Form62
                         If kk1 = 0 Then
                             data_row1 = data_set1.Tables(0).Rows(kk1)
                             cell1.Dispose()
+                            cell1.Items.Clear()
                             cell1.Items.Add(data_row1("unite1"))
                             cell1.Items.Add(data_row1("unite2"))
                             cell1.Items.Add(data_row1("unite3"))
@@ -234,6 +236,7 @@ Partial Public Class Form62
                             If kk1 = 0 Then
                                 data_row1 = data_set1.Tables(0).Rows(kk1)
                                 cell2.Dispose()
+                                cell2.Items.Clear()
                                 cell2.Items.Add(data_row1("unite1"))
                                 cell2.Items.Add(data_row1("unite2"))
                                 cell2.Items.Add(data_row1("unite3"))
@@ -271,6 +274,7 @@ Partial Public Class Form62
                                     DataGridView2.Item(0, rrr).Value = data_row1("mnumber")
                                     DataGridView2.Item(1, rrr).Value = data_row1("mname")
                                     cell3.Dispose()
+                                    cell3.Items.Clear()
                                     cell3.Items.Add(data_row1("unite1"))
                                     cell3.Items.Add(data_row1("unite2"))
                                     cell3.Items.Add(data_row1("unite3"))
@@ -330,6 +334,7 @@ Partial Public Class Form62
                                             DataGridView2.Item(0, rrr).Value = data_row1("trem10")
                                             DataGridView2.Item(1, rrr).Value = data_row1("mname")
                                             cell4.Dispose()
+                                            cell4.Items.Clear()
                                             cell4.Items.Add(data_row1("unite1"))
                                             cell4.Items.Add(data_row1("unite2"))
                                             cell4.Items.Add(data_row1("unite3"))
@@ -379,6 +384,7 @@ Partial Public Class Form62
 
                                                     DataGridView2.Item(1, rrr).Value = data_row1("mname")
                                                     cell6.Dispose()
+                                                    cell6.Items.Clear()
                                                     cell6.Items.Add(data_row1("unite1"))
                                                     cell6.Items.Add(data_row1("unite2"))
                                                     cell6.Items.Add(data_row1("unite3"))
@@ -453,6 +459,7 @@ Partial Public Class Form62
                         DataGridView2.Item(0, rrr).Value = data_row1("mnumber")
                         DataGridView2.Item(1, rrr).Value = data_row1("mname")
                         cell5.Dispose()
+                        cell5.Items.Clear()
                         cell5.Items.Add(data_row1("unite1"))
                         cell5.Items.Add(data_row1("unite2"))
                         cell5.Items.Add(data_row1("unite3"))
@@ -484,6 +491,7 @@ Partial Public Class Form62
                             DataGridView2.Item(0, rrr).Value = data_row1("mnumber")
                             DataGridView2.Item(1, rrr).Value = data_row1("mname")
                             cell5.Dispose()
+                            cell5.Items.Clear()
                             cell5.Items.Add(data_row1("unite1"))
                             cell5.Items.Add(data_row1("unite2"))
                             cell5.Items.Add(data_row1("unite3"))
@@ -521,6 +529,7 @@ Partial Public Class Form62
                     End If
                 Else
                     ' An empty name opens the search panel with an empty search box.
+                    mow_data1_row = jam
                     DataGridView2.Enabled = False
                     GroupBox5.Visible = True
                     GroupBox5.BringToFront()
@@ -910,8 +919,8 @@ Partial Public Class Form62
             data_set2 = New DataSet
             data_adapter2.Fill(data_set2) 'عباره عن جدول وهمي استدعاء 
             kk2 = data_set2.Tables(0).Rows.Count - 1
-            ' A taa02 is skipped only when it equals the row just before it, and the query sets no
-            ' order. Rows A, A, B, A give A, B, A. ComboBox11 and ComboBox12 get one entry per
+            ' A taa02 is skipped when ComboBox11 already holds it, whatever the row order. Rows
+            ' A, A, B, A give A, B. ComboBox11 and ComboBox12 get one entry per
             ' kept row, so their indexes stay paired.
             For s As Integer = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(s)
@@ -922,7 +931,7 @@ Partial Public Class Form62
                     m = d
                 Else
                     d = data_row2.Item("taa02")
-                    If d <> m Then
+                    If Not ComboBox11.Items.Contains(d) Then
                         ComboBox11.Items.Add(d)
                         ComboBox12.Items.Add(data_row2.Item("taa06"))
                         m = d
@@ -1103,11 +1112,15 @@ Partial Public Class Form62
                         ' The stream is left open because Image.FromStream needs its stream for
                         ' the whole life of the image.
                         Dim ms As New IO.MemoryStream(by)
+                        Dim oldImg As System.Drawing.Image = PictureBox3.Image
                         PictureBox3.Image = System.Drawing.Image.FromStream(ms)
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                     Else
                         Try
                             Dim yt As String = pp1 & "wph.jpg"
+                            Dim oldImg As System.Drawing.Image = PictureBox3.Image
                             PictureBox3.Image = System.Drawing.Image.FromFile(yt)
+                            If oldImg IsNot Nothing Then oldImg.Dispose()
                         Catch ex As Exception
 
                         End Try
