@@ -311,6 +311,27 @@ Public Class StockFaultsTests
         Next
     End Sub
 
+    ' Stores > Items directory (tree) (Form231): an item with a purchase on it, found by the search and deleted, is
+    ' refused for its invoice rows; it stays, and the user log libraa21 gets no deletion of it.
+    <Fact>
+    Public Sub AnItemRefusedForItsInvoicesIsNotLoggedAsDeleted()
+        Dim f = Company()
+        Bought(f, "I71D1", "علبة ب71", 2, Nothing)
+        ' A second item sorted first, as the tree selects its first root at opening.
+        Item(f, "I71A1", "غطاء ب71", Account(f, "4201", "مشتريات ب42"))
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                        d.TextBox59.Text = "علبة ب71"
+                        d.ListBox12.SelectedIndex = 0
+                        Raise(d.ListBox12, "OnDoubleClick", EventArgs.Empty)
+                        boxes.Texts.Clear()
+                        d.ToolStripButton3.PerformClick()
+                        Assert.Contains(boxes.Texts, Function(t) t.Contains("حركة فواتير") OrElse t.Contains("movement of bills"))
+                    End Sub)
+        Assert.Single(Rows("select * from treetable1 where mnumber = 'I71D1'"))
+        Assert.Empty(Rows("select * from libraa21").Where(Function(r) r.ItemArray.Contains("I71D1") AndAlso r.ItemArray.Contains("حذف")).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
     ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
     ' box 4202 when cash, on the payment kind given (Nothing: the one the invoice starts on); its full name.
     Private Function Bought(f As Form1, code As String, name As String, qty As Integer, kind As String) As String
