@@ -332,6 +332,43 @@ Public Class StockFaultsTests
         Assert.Empty(Rows("select * from libraa21").Where(Function(r) r.ItemArray.Contains("I71D1") AndAlso r.ItemArray.Contains("حذف")).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
+    ' Stores > Items directory (tree) (Form231): an assembled item (kind 4) found by the search shows its own card,
+    ' not its component's: the note under the components grid is the one saved with it.
+    <Fact>
+    Public Sub AnAssembledItemShowsItsOwnNote()
+        Dim f = Company()
+        Dim acc = Account(f, "7101", "بضاعة ب71")
+        WithScreens(Sub()
+                        Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                        d.TabControl1.SelectedTab = d.TabPage3
+                        Application.DoEvents()
+                        d.ToolStripButton1.PerformClick()
+                        d.TextBox19.Text = "I71C1" : d.TextBox18.Text = "مكون ب71" : d.TextBox6.Text = "3" : d.ComboBox7.Text = acc
+                        d.TextBox52.Text = "ملاحظة المكون"
+                        d.ToolStripButton2.PerformClick()
+                        d.ToolStripButton1.PerformClick()
+                        d.RadioButton2.Checked = True
+                        d.TabControl1.SelectedTab = d.TabPage8
+                        Application.DoEvents()
+                        Edit(d.DataGridView2, "Column13", "I71C1")
+                        d.TabControl1.SelectedTab = d.TabPage3
+                        Application.DoEvents()
+                        d.TextBox19.Text = "I71K1" : d.TextBox18.Text = "مجمع ب71" : d.TextBox6.Text = "9" : d.ComboBox7.Text = acc
+                        d.TextBox52.Text = "ملاحظة المجمع"
+                        d.ToolStripButton2.PerformClick()
+                    End Sub)
+        Assert.Single(Rows("select * from drarador009 where taa04 = 'I71C1'"))
+        WithScreens(Sub()
+                        Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                        For Each name In {"مكون ب71", "مجمع ب71"}
+                            d.TextBox59.Text = name
+                            d.ListBox12.SelectedIndex = 0
+                            Raise(d.ListBox12, "OnDoubleClick", EventArgs.Empty)
+                        Next
+                        Assert.Equal("ملاحظة المجمع", d.TextBox52.Text)
+                    End Sub)
+    End Sub
+
     ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
     ' box 4202 when cash, on the payment kind given (Nothing: the one the invoice starts on); its full name.
     Private Function Bought(f As Form1, code As String, name As String, qty As Integer, kind As String) As String
