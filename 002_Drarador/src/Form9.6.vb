@@ -72,7 +72,10 @@ Partial Public Class Form9
 
             ' The user's rights are applied before this check. When the voucher's rank is above
             ' the user's, the handler stops before the grid and totals are filled.
-            If urank < DomainUpDown1.Text Then Exit Sub
+            If urank < DomainUpDown1.Text Then
+                Cursor = Cursors.Default
+                Exit Sub
+            End If
             DisplayResults()
             DataGrid1.DataSource = data_set.Tables(0)
             Dim tot As Integer = data_set.Tables(0).Rows.Count - 1
@@ -263,7 +266,10 @@ Partial Public Class Form9
 
         ' Same rank rule as in Label15_Click: rights are applied first, then loading stops when
         ' the voucher outranks the user.
-        If urank < DomainUpDown1.Text Then Exit Sub
+        If urank < DomainUpDown1.Text Then
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
         DisplayResults()
         DataGrid1.DataSource = data_set.Tables(0)
         Dim tot As Integer = data_set.Tables(0).Rows.Count - 1
