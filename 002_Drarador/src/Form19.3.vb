@@ -135,6 +135,7 @@ Partial Public Class Form19
             data_adapter4.Fill(data_set4)
             Dim P_result As Integer
             P_result = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             If P_result = 0 Then
                 ' The stored photo is used only when exactly one row matches. No match or several
                 ' matches fall back to wph.jpg.
@@ -145,8 +146,9 @@ Partial Public Class Form19
                 PictureBox1.Image = System.Drawing.Bitmap.FromStream(m)
             Else
                 ' pp1 is joined directly to the file name, so it must end with a path separator.
-                PictureBox1.Image = System.Drawing.Bitmap.FromFile(pp1 & "wph.jpg")
+                PictureBox1.Image = System.Drawing.Bitmap.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Dim pic As New MemoryStream
             ' Saving in RawFormat keeps the image's original encoding.
             PictureBox1.Image.Save(pic, PictureBox1.Image.RawFormat)
@@ -158,9 +160,12 @@ Partial Public Class Form19
             strsql = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             cmd = New SqlClient.SqlCommand(strsql, cn)
             cmd.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = PicByt
-            cn.Open()
-            cmd.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         Catch ex As Exception
             ' The error is only shown and not rethrown, so ToolStripButton2_Click goes on and
             ' still opens the preview.
@@ -188,10 +193,9 @@ Partial Public Class Form19
                 Exit Sub
             End Try
             Try
-                ' A DBNull cell fails the string conversion and the handler exits quietly. A
-                ' Nothing value compares equal to "" below.
-                mhm1 = DataGridView1.Rows(numb).Cells("Column17").Value
-                mhm2 = DataGridView1.Rows(numb).Cells("Column14").Value
+                ' A DBNull or Nothing cell becomes "" through & "" and compares equal to "" below.
+                mhm1 = DataGridView1.Rows(numb).Cells("Column17").Value & ""
+                mhm2 = DataGridView1.Rows(numb).Cells("Column14").Value & ""
             Catch ex As Exception
                 Exit Sub
             End Try
