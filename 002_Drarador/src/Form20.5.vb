@@ -185,7 +185,7 @@ Partial Public Class Form20
             ' the next match.
             For n As Integer = 0 To cr11
 
-                If n > mtgg Then
+                If mtgg Is Nothing OrElse n > mtgg Then
 
                     i_n1 = DataGrid1.Item(n, 0).ToString
                     i_n2 = DataGrid1.Item(n, 1).ToString
