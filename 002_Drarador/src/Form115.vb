@@ -246,7 +246,7 @@ Partial Public Class Form115
     Dim coust_p, coos2 As String
 
 
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Public i_name As String
     Public i_kode As String
 
