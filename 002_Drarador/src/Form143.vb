@@ -449,7 +449,7 @@ Partial Public Class Form143
     Dim per_ss As Decimal
     Dim msg2 As Integer
     Dim coust_p, coos2 As String
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Public i_name As String
     Public i_kode As String
     Dim m400 As String
