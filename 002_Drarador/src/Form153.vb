@@ -54,7 +54,7 @@ Partial Public Class Form153
     Dim price_i153 As Decimal
     Dim price_ii153 As Decimal
     Dim quantity_i153 As Decimal
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Dim acc_nname As String
     Dim txtx1 As String
     Dim start1 As Integer
