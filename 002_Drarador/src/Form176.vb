@@ -620,7 +620,7 @@ Partial Public Class Form176
     Dim d_price_i As Decimal
     Dim msg2 As Integer
     Dim coust_p, coos2 As String
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     ''' <summary>
     ''' Public, so code outside this form can set cli, i_name and i_kode directly. The form is not
     ''' their only writer, and each must hold its value before the form's own code reads it.
