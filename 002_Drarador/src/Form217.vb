@@ -273,7 +273,7 @@ Partial Public Class Form217
     Dim msg2 As Integer
     Dim coust_p As String
     Dim coos2 As String
-    Dim mtgg As String
+    Dim mtgg As String = "-1"
     Public i_name As String
     Public i_kode As String
     Dim m400, h400 As String
