@@ -13,7 +13,7 @@ Partial Public Class Form43
     Private row_r As Integer
     Private qqq_i As Decimal
     Private mmed_ii As Decimal
-    Private mtgg As String
+    Private mtgg As String = "-1"
 
     ''' <summary>
     ''' Sets qqq_i to the stock of store stor_i and mmed_ii to the cost, both converted to the unit
