@@ -277,7 +277,8 @@ Partial Public Class Form130
     Dim sql_connection7 As SqlConnection
     Dim a1, a2, has_jlsa, ajmal, prii1, defaa, per_ss As Decimal
     Dim msg2 As Integer
-    Dim coust_p, coos2, mtgg As String
+    Dim coust_p, coos2 As String
+    Dim mtgg As String = "-1"
     ''' <summary>
     ''' Both strings start as Nothing, not an empty string. A comparison with "" is True for
     ''' Nothing, but calling a member such as Length on them throws until they are assigned.
