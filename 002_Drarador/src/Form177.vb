@@ -273,7 +273,8 @@ Partial Public Class Form177
     Dim sql_connection7 As SqlConnection
     Dim a1, a2, has_jlsa, ajmal, prii1, defaa, per_ss As Decimal
     Dim msg2 As Integer
-    Dim coust_p, coos2, mtgg As String
+    Dim coust_p, coos2 As String
+    Dim mtgg As String = "-1"
     Public i_name As String
     Public i_kode As String
     Dim m400, h400 As String
