@@ -111,13 +111,13 @@ Partial Public Class Form66
 
     ''' <summary>
     ''' Each click resumes after the previous match (mtgg) and checks the code before the name. On
-    ''' reaching cr11 it scrolls back to the top and resets mtgg to 0.
+    ''' reaching cr11 it scrolls back to the top and resets mtgg to -1.
     ''' </summary>
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Try
             lap_datagridveiw1()
             For hh1 = 0 To cr11
-                If hh1 > mtgg Then
+                If mtgg Is Nothing OrElse hh1 > mtgg Then
                     i_kode = DataGridView1.Rows(hh1).Cells("Column1").Value.ToString()
                     i_name = DataGridView1.Rows(hh1).Cells("Column2").Value.ToString()
                     If i_kode.Trim().Contains(TextBox5.Text.Trim()) Then
