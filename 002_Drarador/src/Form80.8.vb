@@ -209,7 +209,7 @@ Partial Public Class Form80
             ' Find-next: only rows after mtgg, the index of the last match, are searched. The item
             ' code is checked before the name, and Contains is case-sensitive.
             For a As Integer = 0 To cr11
-                If a > mtgg Then
+                If mtgg Is Nothing OrElse a > mtgg Then
                     i_kode = DataGridView1.Rows(a).Cells("Column7").Value.ToString()
                     i_name = DataGridView1.Rows(a).Cells("Column1").Value.ToString()
                     If i_kode.Trim.Contains(Me.TextBox5.Text.Trim) = True Then
