@@ -239,7 +239,7 @@ Partial Class Form115
                 ' and the search starts over.
                 If id7 = cr11 Then
                     DataGridView1.FirstDisplayedScrollingRowIndex = 0
-                    mtgg = 0
+                    mtgg = -1
                 End If
             Next
         Catch ex As Exception
