@@ -1074,6 +1074,7 @@ Public Class Form197
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             k = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImg As Image = PictureBox1.Image
             ' The stored image is used only when exactly one hamzaph row matches. Otherwise
             ' wph.jpg is loaded from the pp1 folder.
             If k = 0 Then
@@ -1082,6 +1083,9 @@ Public Class Form197
                 PictureBox1.Image = Image.FromStream(ms)
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+            End If
+            If oldImg IsNot Nothing Then
+                oldImg.Dispose()
             End If
             Dim ms1 As New MemoryStream
             PictureBox1.Image.Save(ms1, PictureBox1.Image.RawFormat)
