@@ -82,9 +82,12 @@ Partial Public Class Form20
             Dim sqlTXT As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim SQLcmd As New System.Data.SqlClient.SqlCommand(sqlTXT, TSQLConnectString)
             SQLcmd.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = mybytearray
-            TSQLConnectString.Open()
-            SQLcmd.ExecuteNonQuery()
-            TSQLConnectString.Close()
+            Try
+                TSQLConnectString.Open()
+                SQLcmd.ExecuteNonQuery()
+            Finally
+                TSQLConnectString.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1062")
         End Try
@@ -181,8 +184,9 @@ Partial Public Class Form20
                 tba11 = tba9 + tba10
                 tba14 = tba12 + tba13
             End If
-            ' These updates have no row filter, so every caltevik row gets the final totals and
-            ' replaces the running values written in the loop. They must run after all inserts.
+            ' These updates cover this print's caltevik rows (hamza40 = tarkhname), so each of them
+            ' gets the final totals in place of the running values written in the loop. They must
+            ' run after all inserts.
             update_record15("caltevik", "tba9", tba9)
             update_record15("caltevik", "tba10", tba10)
             update_record15("caltevik", "tba11", tba11)
@@ -204,16 +208,17 @@ Partial Public Class Form20
 
 #Region "m_update"
     ''' <summary>
-    ''' Sets column t1 to one value on every row of the table. A Nothing value is written as an
-    ''' empty string.
+    ''' Sets column t1 to one value on this print's rows of the table (hamza40 = tarkhname). A
+    ''' Nothing value is written as an empty string.
     ''' </summary>
     Sub update_record15(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         Try
             oCmd = New SqlClient.SqlCommand
             oCmd.Connection = New SqlClient.SqlConnection(CSUD)
-            Dim sql As String = "update " & table_name & " set " & t1 & " = @value"
+            Dim sql As String = "update " & table_name & " set " & t1 & " = @value where hamza40 = @hamza40"
             Dim cmd As New SqlClient.SqlCommand(sql, oCmd.Connection)
             cmd.Parameters.AddWithValue("@value", If(t2, ""))
+            cmd.Parameters.AddWithValue("@hamza40", If(tarkhname, ""))
             oCmd.Connection.Open()
             cmd.ExecuteNonQuery()
         Catch ex As Exception
