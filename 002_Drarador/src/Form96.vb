@@ -372,17 +372,17 @@ Partial Public Class Form96
                     ' gives 350.
                     If acnt <> ComboBox5.Text And acnt = bas42 Then
                         If mtb34 > 0 Then
-                            mtb34 = mtb34 / Val(TextBox2.Text)
+                            mtb34 = mtb34 / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
                         If mtb35 > 0 Then
-                            mtb35 = mtb35 / Val(TextBox2.Text)
+                            mtb35 = mtb35 / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
                     ElseIf acnt <> ComboBox5.Text And acnt <> bas42 Then
                         If mtb34 > 0 Then
-                            mtb34 = (mtb34 * cammm) / Val(TextBox2.Text)
+                            mtb34 = (mtb34 * cammm) / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
                         If mtb35 > 0 Then
-                            mtb35 = (mtb35 * cammm) / Val(TextBox2.Text)
+                            mtb35 = (mtb35 * cammm) / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
                     End If
 
