@@ -198,16 +198,14 @@ Partial Public Class Form96
 
                     End If
                     ' Base-currency amounts shown in another currency are divided by the rate in
-                    ' TextBox2, e.g. 150 / 1.5 = 100. If Val reads TextBox2 as 0, the Decimal
-                    ' division throws, and the Catch below ends the load with only the rows added
-                    ' so far.
+                    ' TextBox2, e.g. 150 / 1.5 = 100. A rate that Val reads as 0 counts as 1.
                     If acount4 <> ComboBox5.Text And acount4 = bas42 Then
 
                         If t1de > 0 Then
-                            t1de = t1de / Val(TextBox2.Text)
+                            t1de = t1de / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
                         If t1ce > 0 Then
-                            t1ce = t1ce / Val(TextBox2.Text)
+                            t1ce = t1ce / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
 
                     ElseIf acount4 <> ComboBox5.Text And acount4 <> bas42 Then
@@ -221,10 +219,10 @@ Partial Public Class Form96
                             ' A foreign amount shown in a different foreign currency goes through
                             ' its own rate acount5 and then the selected rate, e.g. 200 * 0.75 /
                             ' 1.5 = 100.
-                            t1de = t1de * acount5 / Val(TextBox2.Text)
+                            t1de = t1de * acount5 / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
                         If t1ce > 0 Then
-                            t1ce = t1ce * acount5 / Val(TextBox2.Text)
+                            t1ce = t1ce * acount5 / If(Val(TextBox2.Text) = 0, 1, Val(TextBox2.Text))
                         End If
 
                     End If
