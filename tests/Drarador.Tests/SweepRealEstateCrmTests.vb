@@ -26,6 +26,41 @@ Public Class SweepRealEstateCrmTests
                     End Sub)
     End Sub
 
+    ' The membership points (Form201) find a member typed key by key whose mobile starts with another member's whole
+    ' mobile (the shorter one was picked as soon as it was typed, and the box cleared).
+    <Fact>
+    Public Sub TheMembershipPointsFindAMemberWhoseMobileStartsWithAnothers()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        For Each card In {({"SwShortMobile", "0509246810"}), ({"SwLongMobile", "05092468107"})}
+                            Dim m = CType(Opened("Form198", Sub() ProgramFixture.ClickMenu(f, "ButtonItem99")), Form198)
+                            m.TextBox1.Text = card(0) : m.TextBox31.Text = card(1)
+                            m.ToolStripButton2.PerformClick()
+                            m.Close()
+                        Next
+                        Dim p = CType(Opened("Form201", Sub() ProgramFixture.ClickMenu(f, "ButtonItem75")), Form201)
+                        For Each key In "05092468107"
+                            p.TextBox1.Text &= key
+                        Next
+                        Assert.Equal("SwLongMobile", p.Label2.Text)
+                    End Sub)
+    End Sub
+
+    ' A maintenance contract (Form209) started on the 31st for one month ends on the last day of February, a day that
+    ' exists (it ended on 2025/02/30).
+    <Fact>
+    Public Sub AMaintenanceContractFromTheLastDayOfAMonthEndsOnADayThatExists()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim s = CType(Opened("Form210", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4")), Form210)
+                        Dim c = CType(Opened("Form209", Sub() Raise(s.DataGridView1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))), Form209)
+                        c.ToolStripButton1.PerformClick()
+                        c.DomainUpDown2.Text = "01"
+                        c.DateTimePicker1.Value = New Date(2025, 1, 31)
+                        Assert.Equal("2025/02/28", c.Label13.Text)
+                    End Sub)
+    End Sub
+
     ' SMS templates (Form21, from the address book's SMS screen): a deleted template leaves the list.
     <Fact>
     Public Sub ADeletedSmsTemplateLeavesTheList()
