@@ -127,6 +127,34 @@ Public Class VoucherFaultsTests
         End Try
     End Sub
 
+    ' The opening entry voucher (Form20): a line with an amount on both sides is not saved, so it is left out of the
+    ' balance check too; 300 / 0 with 100 / 400 is refused as unbalanced and the stored entry stays (it passed, the
+    ' stored lines were removed and the 300 debit was saved alone).
+    <Fact>
+    Public Sub AnOpeningEntryBalancedOnlyByALineOnBothSidesIsRefused()
+        Dim f = Company()
+        FormTwentyEntry(f)
+        Dim was = aml
+        aml = 0
+        Try
+            WithScreens(Sub(boxes)
+                            Dim stored = Rows("select * from bond1 where bon4 = 'k2'").Select(Function(x) x("acount") & "/" & x("debt") & "/" & x("credit")).ToList()
+                            Dim o = CType(Opened("Form20", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0302")), Form20)
+                            Raise(o.DataGrid1, "OnEnter")
+                            Edit(o.DataGrid1, 1, 0, "100")
+                            Edit(o.DataGrid1, 1, 1, "400")
+                            o.DataGrid1.CurrentCell = New DataGridCell(1, 3)
+                            Application.DoEvents()
+                            Click(o.Label11)
+                            Click(o.Label38)
+                            Assert.True(o.GroupBox8.Visible, "not refused")
+                            Assert.Equal(stored, Rows("select * from bond1 where bon4 = 'k2'").Select(Function(x) x("acount") & "/" & x("debt") & "/" & x("credit")).ToList())
+                        End Sub)
+        Finally
+            aml = was
+        End Try
+    End Sub
+
     ' Vouchers > opening entry (Form98) on a company with no capital account (mony) chosen: "إلغاء" in the store-edits
     ' box loads the entry again with no message.
     <Fact>
