@@ -409,13 +409,14 @@ Partial Public Class Form103
     End Sub
 
     ''' <summary>
-    ''' There is no WHERE clause, so every row of the table is updated. This method does not create
+    ''' Only this print's rows (hamza40 = tarkhname) are updated. This method does not create
     ''' oCmd.Connection; it must already be set, as delet_record2 and Update_20 do.
     ''' </summary>
     Public Sub Update_record8(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
-        Dim sss As String = "update " + table_name + " set " + t1 + " = @t2 "
+        Dim sss As String = "update " + table_name + " set " + t1 + " = @t2 where hamza40 = @hamza40 "
         Dim session As New SqlClient.SqlCommand(sss, oCmd.Connection)
         session.Parameters.AddWithValue("@t2", If(t2, ""))
+        session.Parameters.AddWithValue("@hamza40", If(tarkhname, ""))
         Try
             oCmd.Connection.Open()
             session.ExecuteNonQuery()
