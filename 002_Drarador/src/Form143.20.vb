@@ -9,10 +9,12 @@ Partial Public Class Form143
     ''' </summary>
     Public Sub update_record8(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         Dim sSQL As String
-        sSQL = "update " & table_name & " set " & t1 & " = @t2 "
+        sSQL = "update " & table_name & " set " & t1 & " = @t2 where hamza40 = @hamza40 "
         Dim cmd = New SqlClient.SqlCommand(sSQL, oCmd.Connection)
         ' A Nothing value is stored as an empty string, never as NULL.
         cmd.Parameters.AddWithValue("@t2", If(t2, ""))
+        ' Only this print's rows (hamza40 = tarkhname) are updated.
+        cmd.Parameters.AddWithValue("@hamza40", If(tarkhname, ""))
         Try
             oCmd.Connection.Open()
             cmd.ExecuteNonQuery()
