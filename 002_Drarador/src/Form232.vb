@@ -414,7 +414,7 @@ Public Class Form232
     Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
         Try
             ListView2.Items.Clear()
-            TextBox1.Text = ""
+            If TextBox3.Text <> "" Then TextBox1.Text = ""
             Dim MNO As String = TextBox3.Text.Trim
             ' Fewer than three characters hides the list without querying.
             If MNO = "" Or MNO.Length < 3 Then
