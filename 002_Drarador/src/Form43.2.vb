@@ -43,7 +43,7 @@ Partial Public Class Form43
             End If
             ListBox1.Items.Clear()
             ' Clearing TextBox3 raises its TextChanged handler only if it held text. That handler
-            ' empties ListView2 and sets TextBox1 to empty.
+            ' empties ListView2 and leaves TextBox1 as typed.
             TextBox3.Text = ""
             ' AND binds tighter than OR, so each OR branch pairs the name test with one mchek
             ' value. Only rows with mchek 0, 2 or 3 match.
@@ -120,7 +120,7 @@ Partial Public Class Form43
         Dim i As Integer
         Try
             ListView2.Items.Clear()
-            TextBox1.Text = ""
+            If TextBox3.Text <> "" Then TextBox1.Text = ""
             Dim aa As String = TextBox3.Text.Trim
             ' Fewer than 3 characters hides the list without querying the database.
             If aa = "" Or aa.Length < 3 Then
