@@ -51,16 +51,17 @@ Partial Public Class Form176
         End Try
     End Sub
     ''' <summary>
-    ''' There is no WHERE clause, so column t1 is set to t2 in every row of table_name. A null t2 is
+    ''' Column t1 is set to t2 in this print's rows of table_name (hamza40 = tarkhname). A null t2 is
     ''' written as an empty string.
     ''' </summary>
     Public Sub Update_record8(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         oCmd = New SqlCommand With {
             .Connection = New SqlConnection(CSUD)
         }
-        Dim strSQL As String = "update " & table_name & " set " & t1 & " = @t2 "
+        Dim strSQL As String = "update " & table_name & " set " & t1 & " = @t2 where hamza40 = @hamza40 "
         Dim myCommand As SqlCommand = New SqlCommand(strSQL, oCmd.Connection)
         myCommand.Parameters.AddWithValue("@t2", If(t2, ""))
+        myCommand.Parameters.AddWithValue("@hamza40", If(tarkhname, ""))
         Try
             oCmd.Connection.Open()
             myCommand.ExecuteNonQuery()
