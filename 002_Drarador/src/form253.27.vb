@@ -374,9 +374,10 @@ Partial Public Class form253
         End If
     End Sub
     Public Sub Update_record8(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
-        Dim SQL As String = "update " & table_name & " set " & t1 & " = @t2 "
+        Dim SQL As String = "update " & table_name & " set " & t1 & " = @t2 where hamza40 = @hamza40 "
         Dim uCmd2 As New SqlClient.SqlCommand(SQL, oCmd.Connection)
         uCmd2.Parameters.AddWithValue("@t2", If(t2, ""))
+        uCmd2.Parameters.AddWithValue("@hamza40", If(tarkhname, ""))
 
         Try
             oCmd.Connection.Open()
