@@ -193,14 +193,6 @@ Partial Public Class Form184
                     cli104 = 0
                     Button104.BackColor = Color.Transparent
                 End If
-                ' Runs after the two single-style checks: a bold-italic font has already lit
-                ' both buttons above, and this block sets them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli105 = 1
-                    Button105.BackColor = Color.Gold
-                    cli104 = 1
-                    Button104.BackColor = Color.Gold
-                End If
 
 
                 ' Underline is read from its own property, so it is lit or cleared whatever bold
@@ -262,12 +254,6 @@ Partial Public Class Form184
                     cli6 = 0
                     Button6.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli7 = 1
-                    Button7.BackColor = Color.Gold
-                    cli6 = 1
-                    Button6.BackColor = Color.Gold
-                End If
 
 
                 If FontDialog1.Font.Underline = True Then
@@ -323,12 +309,6 @@ Partial Public Class Form184
                 Else
                     cli13 = 0
                     Button13.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli14 = 1
-                    Button14.BackColor = Color.Gold
-                    cli13 = 1
-                    Button13.BackColor = Color.Gold
                 End If
 
 
@@ -388,12 +368,6 @@ Partial Public Class Form184
                     cli20 = 0
                     Button20.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli21 = 1
-                    Button21.BackColor = Color.Gold
-                    cli20 = 1
-                    Button20.BackColor = Color.Gold
-                End If
 
 
                 If FontDialog1.Font.Underline = True Then
@@ -452,12 +426,6 @@ Partial Public Class Form184
                     cli27 = 0
                     Button27.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli28 = 1
-                    Button28.BackColor = Color.Gold
-                    cli27 = 1
-                    Button27.BackColor = Color.Gold
-                End If
 
 
                 If FontDialog1.Font.Underline = True Then
@@ -515,12 +483,6 @@ Partial Public Class Form184
                 Else
                     cli34 = 0
                     Button34.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli35 = 1
-                    Button35.BackColor = Color.Gold
-                    cli34 = 1
-                    Button34.BackColor = Color.Gold
                 End If
 
 

@@ -47,8 +47,6 @@ Partial Public Class Form184
             End If
             Label35.Text = FontDialog1.Font.Name
             Label34.Text = FontDialog1.Font.Size
-            ' FontStyle is a flags enum, so ToString gives the exact set of names. Bold alone
-            ' gives "Bold", and bold plus italic gives "Bold, Italic".
             If FontDialog1.Font.Bold Then
                 cli63 = 1
                 Button63.BackColor = Color.Gold
@@ -62,14 +60,6 @@ Partial Public Class Form184
             Else
                 cli62 = 0
                 Button62.BackColor = Color.Transparent
-            End If
-            ' This check follows the two single-style checks. For "Bold, Italic" both of those
-            ' checks already set cli63 and cli62 to 1, and this block sets them again.
-            If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                cli63 = 1
-                Button63.BackColor = Color.Gold
-                cli62 = 1
-                Button62.BackColor = Color.Gold
             End If
             ' Underline is read from its own property, so it does not depend on the style-name
             ' comparisons above.
@@ -130,14 +120,6 @@ Partial Public Class Form184
                 cli41 = 0
                 Button41.BackColor = Color.Transparent
             End If
-            ' Follows the two single-style checks, which already set both flags when the style is
-            ' "Bold, Italic".
-            If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                cli42 = 1
-                Button42.BackColor = Color.Gold
-                cli41 = 1
-                Button41.BackColor = Color.Gold
-            End If
             If FontDialog1.Font.Underline = True Then
                 cli40 = 1
                 Button40.BackColor = Color.Gold
@@ -193,14 +175,6 @@ Partial Public Class Form184
                 cli48 = 0
                 Button48.BackColor = Color.Transparent
             End If
-            ' Follows the two single-style checks, which already set both flags when the style is
-            ' "Bold, Italic".
-            If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                cli49 = 1
-                Button49.BackColor = Color.Gold
-                cli48 = 1
-                Button48.BackColor = Color.Gold
-            End If
             If FontDialog1.Font.Underline = True Then
                 cli47 = 1
                 Button47.BackColor = Color.Gold
@@ -255,14 +229,6 @@ Partial Public Class Form184
             Else
                 cli55 = 0
                 Button55.BackColor = Color.Transparent
-            End If
-            ' Follows the two single-style checks, which already set both flags when the style is
-            ' "Bold, Italic".
-            If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                cli56 = 1
-                Button56.BackColor = Color.Gold
-                cli55 = 1
-                Button55.BackColor = Color.Gold
             End If
             If FontDialog1.Font.Underline = True Then
                 cli54 = 1

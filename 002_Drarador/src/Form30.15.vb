@@ -344,14 +344,6 @@ Partial Public Class Form30
                     cli104 = 0
                     Button104.BackColor = System.Drawing.Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli105 = 1
-                    Button105.BackColor = System.Drawing.Color.Gold
-                    cli104 = 1
-                    Button104.BackColor = System.Drawing.Color.Gold
-                End If
                 ' Underline is read from its own property rather than from the style text. That
                 ' keeps this button correct whatever the bold and italic tests did.
                 If FontDialog1.Font.Underline = True Then
@@ -409,12 +401,6 @@ Partial Public Class Form30
                     cli111 = 0
                     Button111.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli112 = 1
-                    Button112.BackColor = System.Drawing.Color.Gold
-                    cli111 = 1
-                    Button111.BackColor = System.Drawing.Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli110 = 1
                     Button110.BackColor = System.Drawing.Color.Gold
@@ -468,12 +454,6 @@ Partial Public Class Form30
                     cli118 = 0
                     Button118.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli119 = 1
-                    Button119.BackColor = System.Drawing.Color.Gold
-                    cli118 = 1
-                    Button118.BackColor = System.Drawing.Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli117 = 1
                     Button117.BackColor = System.Drawing.Color.Gold
@@ -526,12 +506,6 @@ Partial Public Class Form30
                 Else
                     cli125 = 0
                     Button125.BackColor = System.Drawing.Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli126 = 1
-                    Button126.BackColor = System.Drawing.Color.Gold
-                    cli125 = 1
-                    Button125.BackColor = System.Drawing.Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli124 = 1
@@ -589,12 +563,6 @@ Partial Public Class Form30
                     cli307 = 0
                     Button307.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli308 = 1
-                    Button308.BackColor = System.Drawing.Color.Gold
-                    cli307 = 1
-                    Button307.BackColor = System.Drawing.Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli306 = 1
                     Button306.BackColor = System.Drawing.Color.Gold
@@ -650,14 +618,6 @@ Partial Public Class Form30
                 Else
                     cli132 = 0
                     Button132.BackColor = System.Drawing.Color.Transparent
-                End If
-                ' Each style flag is set along with its button colour, so cli133 and cli132 agree
-                ' with what the buttons show.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli133 = 1
-                    Button133.BackColor = System.Drawing.Color.Gold
-                    cli132 = 1
-                    Button132.BackColor = System.Drawing.Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli131 = 1

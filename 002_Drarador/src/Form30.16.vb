@@ -65,14 +65,6 @@ Partial Public Class Form30
                     cli139 = 0
                     Button139.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli140 = 1
-                    Button140.BackColor = Color.Gold
-                    cli139 = 1
-                    Button139.BackColor = Color.Gold
-                End If
 
                 ' Underline is read from its own property rather than from the style name, so it
                 ' is set or cleared regardless of bold and italic.
@@ -137,12 +129,6 @@ Partial Public Class Form30
                     cli146 = 0
                     Button146.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli147 = 1
-                    Button147.BackColor = Color.Gold
-                    cli146 = 1
-                    Button146.BackColor = Color.Gold
-                End If
 
                 If FontDialog1.Font.Underline = True Then
                     cli145 = 1
@@ -200,12 +186,6 @@ Partial Public Class Form30
                 Else
                     cli153 = 0
                     Button153.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli154 = 1
-                    Button154.BackColor = Color.Gold
-                    cli153 = 1
-                    Button153.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then
@@ -265,12 +245,6 @@ Partial Public Class Form30
                     cli434 = 0
                     Button434.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli435 = 1
-                    Button435.BackColor = Color.Gold
-                    cli434 = 1
-                    Button434.BackColor = Color.Gold
-                End If
 
                 If FontDialog1.Font.Underline = True Then
                     cli433 = 1
@@ -328,12 +302,6 @@ Partial Public Class Form30
                 Else
                     cli160 = 0
                     Button160.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli161 = 1
-                    Button161.BackColor = Color.Gold
-                    cli160 = 1
-                    Button160.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then
@@ -393,12 +361,6 @@ Partial Public Class Form30
                     cli405 = 0
                     Button405.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli406 = 1
-                    Button406.BackColor = Color.Gold
-                    cli405 = 1
-                    Button405.BackColor = Color.Gold
-                End If
 
                 If FontDialog1.Font.Underline = True Then
                     cli404 = 1
@@ -457,12 +419,6 @@ Partial Public Class Form30
                     cli167 = 0
                     Button167.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli168 = 1
-                    Button168.BackColor = Color.Gold
-                    cli167 = 1
-                    Button167.BackColor = Color.Gold
-                End If
 
                 If FontDialog1.Font.Underline = True Then
                     cli166 = 1
@@ -520,12 +476,6 @@ Partial Public Class Form30
                 Else
                     cli174 = 0
                     Button174.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli175 = 1
-                    Button175.BackColor = Color.Gold
-                    cli174 = 1
-                    Button174.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then

@@ -59,14 +59,6 @@ Partial Public Class Form30
                     cli181 = 0
                     Button181.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli182 = 1
-                    Button182.BackColor = Color.Gold
-                    cli181 = 1
-                    Button181.BackColor = Color.Gold
-                End If
                 ' Underline is read from its own property, not from the style text.
                 If FontDialog1.Font.Underline = True Then
                     cli180 = 1
@@ -126,14 +118,6 @@ Partial Public Class Form30
                     cli188 = 0
                     Button188.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli189 = 1
-                    Button189.BackColor = Color.Gold
-                    cli188 = 1
-                    Button188.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli187 = 1
                     Button187.BackColor = Color.Gold
@@ -189,14 +173,6 @@ Partial Public Class Form30
                 Else
                     cli195 = 0
                     Button195.BackColor = Color.Transparent
-                End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli196 = 1
-                    Button196.BackColor = Color.Gold
-                    cli195 = 1
-                    Button195.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli194 = 1
@@ -254,14 +230,6 @@ Partial Public Class Form30
                     cli202 = 0
                     Button202.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli203 = 1
-                    Button203.BackColor = Color.Gold
-                    cli202 = 1
-                    Button202.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli201 = 1
                     Button201.BackColor = Color.Gold
@@ -317,14 +285,6 @@ Partial Public Class Form30
                 Else
                     cli209 = 0
                     Button209.BackColor = Color.Transparent
-                End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli210 = 1
-                    Button210.BackColor = Color.Gold
-                    cli209 = 1
-                    Button209.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli208 = 1
@@ -382,14 +342,6 @@ Partial Public Class Form30
                     cli216 = 0
                     Button216.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli217 = 1
-                    Button217.BackColor = Color.Gold
-                    cli216 = 1
-                    Button216.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli215 = 1
                     Button215.BackColor = Color.Gold
@@ -445,14 +397,6 @@ Partial Public Class Form30
                 Else
                     cli223 = 0
                     Button223.BackColor = Color.Transparent
-                End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli224 = 1
-                    Button224.BackColor = Color.Gold
-                    cli223 = 1
-                    Button223.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli222 = 1
@@ -511,14 +455,6 @@ Partial Public Class Form30
                 Else
                     cli603 = 0
                     Button603.BackColor = Color.Transparent
-                End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli602 = 1
-                    Button602.BackColor = Color.Gold
-                    cli603 = 1
-                    Button603.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli604 = 1

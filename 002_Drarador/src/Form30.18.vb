@@ -57,14 +57,6 @@ Partial Public Class Form30
                     cli561 = 0
                     Button561.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli560 = 1
-                    Button560.BackColor = Color.Gold
-                    cli561 = 1
-                    Button561.BackColor = Color.Gold
-                End If
                 ' Underline is read from its own property, so it is set independently of the bold
                 ' and italic checks.
                 If FontDialog1.Font.Underline = True Then
@@ -122,12 +114,6 @@ Partial Public Class Form30
                     cli568 = 0
                     Button568.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli567 = 1
-                    Button567.BackColor = Color.Gold
-                    cli568 = 1
-                    Button568.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli569 = 1
                     Button569.BackColor = Color.Gold
@@ -180,12 +166,6 @@ Partial Public Class Form30
                 Else
                     cli588 = 0
                     Button588.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli589 = 1
-                    Button589.BackColor = Color.Gold
-                    cli588 = 1
-                    Button588.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli587 = 1
@@ -240,12 +220,6 @@ Partial Public Class Form30
                     cli584 = 0
                     Button584.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli585 = 1
-                    Button585.BackColor = Color.Gold
-                    cli584 = 1
-                    Button584.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli583 = 1
                     Button583.BackColor = Color.Gold
@@ -299,12 +273,6 @@ Partial Public Class Form30
                     cli580 = 0
                     Button580.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli581 = 1
-                    Button581.BackColor = Color.Gold
-                    cli580 = 1
-                    Button580.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli579 = 1
                     Button579.BackColor = Color.Gold
@@ -357,12 +325,6 @@ Partial Public Class Form30
                 Else
                     cli230 = 0
                     Button230.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli231 = 1
-                    Button231.BackColor = Color.Gold
-                    cli230 = 1
-                    Button230.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli229 = 1
@@ -419,12 +381,6 @@ Partial Public Class Form30
                     cli610 = 0
                     Button610.BackColor = Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli609 = 1
-                    Button609.BackColor = Color.Gold
-                    cli610 = 1
-                    Button610.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli611 = 1
                     Button611.BackColor = Color.Gold
@@ -479,12 +435,6 @@ Partial Public Class Form30
                 Else
                     cli624 = 0
                     Button624.BackColor = Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli623 = 1
-                    Button623.BackColor = Color.Gold
-                    cli624 = 1
-                    Button624.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli625 = 1

@@ -76,15 +76,6 @@ Partial Public Class Form30
                     Button237.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli238 = 1
-                    Button238.BackColor = Color.Gold
-                    cli237 = 1
-                    Button237.BackColor = Color.Gold
-                End If
-
                 ' Underline is read from its own property, so this toggle is set whatever the bold
                 ' and italic checks found.
                 If FontDialog1.Font.Underline Then
@@ -149,15 +140,6 @@ Partial Public Class Form30
                     Button244.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli245 = 1
-                    Button245.BackColor = Color.Gold
-                    cli244 = 1
-                    Button244.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli243 = 1
                     Button243.BackColor = Color.Gold
@@ -215,13 +197,6 @@ Partial Public Class Form30
                 Else
                     cli251 = 0
                     Button251.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli252 = 1
-                    Button252.BackColor = Color.Gold
-                    cli251 = 1
-                    Button251.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline Then
@@ -283,13 +258,6 @@ Partial Public Class Form30
                     Button258.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli259 = 1
-                    Button259.BackColor = Color.Gold
-                    cli258 = 1
-                    Button258.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli257 = 1
                     Button257.BackColor = Color.Gold
@@ -347,13 +315,6 @@ Partial Public Class Form30
                 Else
                     cli265 = 0
                     Button265.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli266 = 1
-                    Button266.BackColor = Color.Gold
-                    cli265 = 1
-                    Button265.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline Then
@@ -415,13 +376,6 @@ Partial Public Class Form30
                     Button272.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli273 = 1
-                    Button273.BackColor = Color.Gold
-                    cli272 = 1
-                    Button272.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli271 = 1
                     Button271.BackColor = Color.Gold
@@ -479,13 +433,6 @@ Partial Public Class Form30
                 Else
                     cli279 = 0
                     Button279.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli280 = 1
-                    Button280.BackColor = Color.Gold
-                    cli279 = 1
-                    Button279.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline Then
@@ -547,13 +494,6 @@ Partial Public Class Form30
                     Button286.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli287 = 1
-                    Button287.BackColor = Color.Gold
-                    cli286 = 1
-                    Button286.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli285 = 1
                     Button285.BackColor = Color.Gold
@@ -611,13 +551,6 @@ Partial Public Class Form30
                 Else
                     cli293 = 0
                     Button293.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli294 = 1
-                    Button294.BackColor = Color.Gold
-                    cli293 = 1
-                    Button293.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline Then

@@ -951,14 +951,6 @@ Partial Public Class Form30
                     Button314.BackColor = Color.Transparent
 
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli315 = 1
-                    Button315.BackColor = Color.Gold
-                    cli314 = 1
-                    Button314.BackColor = Color.Gold
-                End If
                 ' Underline is read from its own property rather than from the style string, so it
                 ' is set independently of the Bold and Italic checks.
                 If FontDialog1.Font.Underline = True Then

@@ -404,15 +404,6 @@ Partial Public Class Form30
                     Button452.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli453 = 1
-                    Button453.BackColor = Color.Gold
-                    cli452 = 1
-                    Button452.BackColor = Color.Gold
-                End If
-
                 ' Underline is read from its own property, so it is set or cleared whichever style
                 ' string matched above.
                 If FontDialog1.Font.Underline = True Then
@@ -481,13 +472,6 @@ Partial Public Class Form30
                     Button459.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli460 = 1
-                    Button460.BackColor = Color.Gold
-                    cli459 = 1
-                    Button459.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli458 = 1
                     Button458.BackColor = Color.Gold
@@ -550,13 +534,6 @@ Partial Public Class Form30
                 Else
                     cli466 = 0
                     Button466.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli467 = 1
-                    Button467.BackColor = Color.Gold
-                    cli466 = 1
-                    Button466.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then
@@ -623,13 +600,6 @@ Partial Public Class Form30
                     Button473.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli474 = 1
-                    Button474.BackColor = Color.Gold
-                    cli473 = 1
-                    Button473.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli472 = 1
                     Button472.BackColor = Color.Gold
@@ -694,13 +664,6 @@ Partial Public Class Form30
                     Button480.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli481 = 1
-                    Button481.BackColor = Color.Gold
-                    cli480 = 1
-                    Button480.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli479 = 1
                     Button479.BackColor = Color.Gold
@@ -763,13 +726,6 @@ Partial Public Class Form30
                 Else
                     cli508 = 0
                     Button508.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli509 = 1
-                    Button509.BackColor = Color.Gold
-                    cli508 = 1
-                    Button508.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then

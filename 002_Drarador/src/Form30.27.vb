@@ -75,8 +75,6 @@ Partial Public Class Form30
                 ' The Single becomes text in the current culture. For example, 10.5 shows as
                 ' "10,5" under a comma-decimal culture and is read back the same way next time.
                 Label183.Text = FontDialog1.Font.Size
-                ' FontStyle.ToString joins the set flag names with a comma and a space. Plain bold
-                ' gives "Bold", and bold with italic gives "Bold, Italic".
                 If FontDialog1.Font.Bold Then
                     ' Each cli value mirrors its button: 1 goes with Gold and 0 with Transparent.
                     ' Keep the two in step, because the colour is what the next opening reads.
@@ -93,15 +91,6 @@ Partial Public Class Form30
                 Else
                     cli501 = 0
                     Button501.BackColor = Color.Transparent
-                End If
-
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli502 = 1
-                    Button502.BackColor = Color.Gold
-                    cli501 = 1
-                    Button501.BackColor = Color.Gold
                 End If
 
                 ' Underline is read from its own property, not from the style name, so this toggle
@@ -167,15 +156,6 @@ Partial Public Class Form30
                     Button494.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli495 = 1
-                    Button495.BackColor = Color.Gold
-                    cli494 = 1
-                    Button494.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli493 = 1
                     Button493.BackColor = Color.Gold
@@ -233,15 +213,6 @@ Partial Public Class Form30
                 Else
                     cli487 = 0
                     Button487.BackColor = Color.Transparent
-                End If
-
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli488 = 1
-                    Button488.BackColor = Color.Gold
-                    cli487 = 1
-                    Button487.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then
@@ -303,15 +274,6 @@ Partial Public Class Form30
                     Button543.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli544 = 1
-                    Button544.BackColor = Color.Gold
-                    cli543 = 1
-                    Button543.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli542 = 1
                     Button542.BackColor = Color.Gold
@@ -369,15 +331,6 @@ Partial Public Class Form30
                 Else
                     cli536 = 0
                     Button536.BackColor = Color.Transparent
-                End If
-
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli537 = 1
-                    Button537.BackColor = Color.Gold
-                    cli536 = 1
-                    Button536.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then
@@ -439,15 +392,6 @@ Partial Public Class Form30
                     Button529.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli530 = 1
-                    Button530.BackColor = Color.Gold
-                    cli529 = 1
-                    Button529.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli528 = 1
                     Button528.BackColor = Color.Gold
@@ -505,15 +449,6 @@ Partial Public Class Form30
                 Else
                     cli522 = 0
                     Button522.BackColor = Color.Transparent
-                End If
-
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli523 = 1
-                    Button523.BackColor = Color.Gold
-                    cli522 = 1
-                    Button522.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then
@@ -575,15 +510,6 @@ Partial Public Class Form30
                     Button515.BackColor = Color.Transparent
                 End If
 
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli516 = 1
-                    Button516.BackColor = Color.Gold
-                    cli515 = 1
-                    Button515.BackColor = Color.Gold
-                End If
-
                 If FontDialog1.Font.Underline = True Then
                     cli514 = 1
                     Button514.BackColor = Color.Gold
@@ -641,15 +567,6 @@ Partial Public Class Form30
                 Else
                     cli550 = 0
                     Button550.BackColor = Color.Transparent
-                End If
-
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli551 = 1
-                    Button551.BackColor = Color.Gold
-                    cli550 = 1
-                    Button550.BackColor = Color.Gold
                 End If
 
                 If FontDialog1.Font.Underline = True Then

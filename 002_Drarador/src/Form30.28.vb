@@ -54,14 +54,6 @@ Partial Public Class Form30
                     cli592 = 0
                     Button592.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli593 = 1
-                    Button593.BackColor = Color.Gold
-                    cli592 = 1
-                    Button592.BackColor = Color.Gold
-                End If
                 ' Underline is read from its own property rather than from the style string. It is
                 ' set whatever the bold and italic checks decided.
                 If FontDialog1.Font.Underline = True Then
@@ -120,14 +112,6 @@ Partial Public Class Form30
                 Else
                     cli413 = 0
                     Button413.BackColor = Color.Transparent
-                End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli414 = 1
-                    Button414.BackColor = Color.Gold
-                    cli413 = 1
-                    Button413.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli412 = 1

@@ -75,14 +75,6 @@ Partial Public Class Form30
                     cli5 = 0
                     Button5.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli5 = 1
-                    Button5.BackColor = Color.Gold
-                    cli4 = 1
-                    Button4.BackColor = Color.Gold
-                End If
                 ' Underline is read from its own property, not the style string, so it is set
                 ' whatever the other flags hold.
                 If FontDialog1.Font.Underline = True Then

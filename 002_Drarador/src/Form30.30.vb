@@ -133,14 +133,6 @@ Partial Public Class Form30
                     cli420 = 0
                     Button420.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli421 = 1
-                    Button421.BackColor = Color.Gold
-                    cli420 = 1
-                    Button420.BackColor = Color.Gold
-                End If
                 ' Underline is read from its own property rather than from the style text, so it
                 ' is set whether or not bold or italic is also present.
                 If FontDialog1.Font.Underline = True Then
@@ -274,14 +266,6 @@ Partial Public Class Form30
                     cli448 = 0
                     Button448.BackColor = Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli449 = 1
-                    Button449.BackColor = Color.Gold
-                    cli448 = 1
-                    Button448.BackColor = Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli447 = 1
                     Button447.BackColor = Color.Gold
@@ -338,14 +322,6 @@ Partial Public Class Form30
                 Else
                     cli427 = 0
                     Button427.BackColor = Color.Transparent
-                End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli428 = 1
-                    Button428.BackColor = Color.Gold
-                    cli427 = 1
-                    Button427.BackColor = Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli426 = 1

@@ -244,14 +244,6 @@ Partial Public Class Form30
                 cli8 = 0
                 Button8.BackColor = Color.Transparent
             End If
-            ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-            ' them again.
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli8 = 1
-                Button8.BackColor = Color.Gold
-                cli9 = 1
-                Button9.BackColor = Color.Gold
-            End If
             ' Underline is read from the font's own property rather than the style text, so this
             ' test holds whatever other flags are set.
             If FontDialog1.Font.Underline = True Then
@@ -310,12 +302,6 @@ Partial Public Class Form30
                 cli12 = 0
                 Button12.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli12 = 1
-                Button12.BackColor = Color.Gold
-                cli13 = 1
-                Button13.BackColor = Color.Gold
-            End If
             If FontDialog1.Font.Underline = True Then
                 cli11 = 1
                 Button11.BackColor = Color.Gold
@@ -368,12 +354,6 @@ Partial Public Class Form30
             Else
                 cli16 = 0
                 Button16.BackColor = Color.Transparent
-            End If
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli16 = 1
-                Button16.BackColor = Color.Gold
-                cli17 = 1
-                Button17.BackColor = Color.Gold
             End If
             If FontDialog1.Font.Underline = True Then
                 cli15 = 1
@@ -428,12 +408,6 @@ Partial Public Class Form30
                 cli20 = 0
                 Button20.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli20 = 1
-                Button20.BackColor = Color.Gold
-                cli21 = 1
-                Button21.BackColor = Color.Gold
-            End If
             If FontDialog1.Font.Underline = True Then
                 cli19 = 1
                 Button19.BackColor = Color.Gold
@@ -486,12 +460,6 @@ Partial Public Class Form30
             Else
                 cli24 = 0
                 Button24.BackColor = Color.Transparent
-            End If
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli24 = 1
-                Button24.BackColor = Color.Gold
-                cli25 = 1
-                Button25.BackColor = Color.Gold
             End If
             If FontDialog1.Font.Underline = True Then
                 cli23 = 1
@@ -546,12 +514,6 @@ Partial Public Class Form30
                 cli28 = 0
                 Button28.BackColor = Color.Transparent
             End If
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli28 = 1
-                Button28.BackColor = Color.Gold
-                cli29 = 1
-                Button29.BackColor = Color.Gold
-            End If
             If FontDialog1.Font.Underline = True Then
                 cli27 = 1
                 Button27.BackColor = Color.Gold
@@ -605,12 +567,6 @@ Partial Public Class Form30
             Else
                 cli32 = 0
                 Button32.BackColor = Color.Transparent
-            End If
-            If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                cli32 = 1
-                Button32.BackColor = Color.Gold
-                cli33 = 1
-                Button33.BackColor = Color.Gold
             End If
             ' This writes cli31 and Button31's colour, the same state that Button31_Click toggles.
             If FontDialog1.Font.Underline = True Then

@@ -58,14 +58,6 @@ Partial Public Class Form30
                     cli36 = 0
                     Button36.BackColor = System.Drawing.Color.Transparent
                 End If
-                ' For "Bold, Italic" the two checks above have already set both flags; this block sets
-                ' them again.
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli36 = 1
-                    Button36.BackColor = System.Drawing.Color.Gold
-                    cli37 = 1
-                    Button37.BackColor = System.Drawing.Color.Gold
-                End If
                 ' Underline is read from its own property, so it is kept whatever the bold and
                 ' italic checks found.
                 If FontDialog1.Font.Underline = True Then
@@ -130,12 +122,6 @@ Partial Public Class Form30
                     cli40 = 0
                     Button40.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli40 = 1
-                    Button40.BackColor = System.Drawing.Color.Gold
-                    cli41 = 1
-                    Button41.BackColor = System.Drawing.Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli39 = 1
                     Button39.BackColor = System.Drawing.Color.Gold
@@ -195,12 +181,6 @@ Partial Public Class Form30
                 Else
                     cli44 = 0
                     Button44.BackColor = System.Drawing.Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli44 = 1
-                    Button44.BackColor = System.Drawing.Color.Gold
-                    cli45 = 1
-                    Button45.BackColor = System.Drawing.Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli43 = 1
@@ -262,12 +242,6 @@ Partial Public Class Form30
                     cli48 = 0
                     Button48.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli48 = 1
-                    Button48.BackColor = System.Drawing.Color.Gold
-                    cli49 = 1
-                    Button49.BackColor = System.Drawing.Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli47 = 1
                     Button47.BackColor = System.Drawing.Color.Gold
@@ -328,12 +302,6 @@ Partial Public Class Form30
                     cli52 = 0
                     Button52.BackColor = System.Drawing.Color.Transparent
                 End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli52 = 1
-                    Button52.BackColor = System.Drawing.Color.Gold
-                    cli53 = 1
-                    Button53.BackColor = System.Drawing.Color.Gold
-                End If
                 If FontDialog1.Font.Underline = True Then
                     cli51 = 1
                     Button51.BackColor = System.Drawing.Color.Gold
@@ -393,12 +361,6 @@ Partial Public Class Form30
                 Else
                     cli56 = 0
                     Button56.BackColor = System.Drawing.Color.Transparent
-                End If
-                If FontDialog1.Font.Style.ToString() = "Bold, Italic" Then
-                    cli56 = 1
-                    Button56.BackColor = System.Drawing.Color.Gold
-                    cli57 = 1
-                    Button57.BackColor = System.Drawing.Color.Gold
                 End If
                 If FontDialog1.Font.Underline = True Then
                     cli55 = 1
