@@ -67,18 +67,6 @@ Partial Public Class Form30
                     Button300.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli301 = 1
-                    Button301.BackColor = Color.Gold
-                    cli300 = 1
-                    Button300.BackColor = Color.Gold
-                Else
-                    cli301 = 0
-                    Button301.BackColor = Color.Transparent
-                    cli300 = 0
-                    Button300.BackColor = Color.Transparent
-                End If
-
                 ' Underline is read from its own property, not from the style string, so this
                 ' marker is set whatever other styles come with it.
                 If FontDialog1.Font.Underline = True Then
@@ -145,18 +133,6 @@ Partial Public Class Form30
                     cli441 = 1
                     Button441.BackColor = Color.Gold
                 Else
-                    cli441 = 0
-                    Button441.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli442 = 1
-                    Button442.BackColor = Color.Gold
-                    cli441 = 1
-                    Button441.BackColor = Color.Gold
-                Else
-                    cli442 = 0
-                    Button442.BackColor = Color.Transparent
                     cli441 = 0
                     Button441.BackColor = Color.Transparent
                 End If
