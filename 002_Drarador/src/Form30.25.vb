@@ -85,18 +85,6 @@ Partial Public Class Form30
                     Button321.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli322 = 1
-                    Button322.BackColor = Color.Gold
-                    cli321 = 1
-                    Button321.BackColor = Color.Gold
-                Else
-                    cli322 = 0
-                    Button322.BackColor = Color.Transparent
-                    cli321 = 0
-                    Button321.BackColor = Color.Transparent
-                End If
-
                 ' Underline is read from its own property, so it is set whether or not bold or
                 ' italic are also on.
                 If FontDialog1.Font.Underline Then
@@ -216,18 +204,6 @@ Partial Public Class Form30
                     Button335.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli336 = 1
-                    Button336.BackColor = Color.Gold
-                    cli335 = 1
-                    Button335.BackColor = Color.Gold
-                Else
-                    cli336 = 0
-                    Button336.BackColor = Color.Transparent
-                    cli335 = 0
-                    Button335.BackColor = Color.Transparent
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli334 = 1
                     Button334.BackColor = Color.Gold
@@ -299,18 +275,6 @@ Partial Public Class Form30
                     Button363.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli364 = 1
-                    Button364.BackColor = Color.Gold
-                    cli363 = 1
-                    Button363.BackColor = Color.Gold
-                Else
-                    cli364 = 0
-                    Button364.BackColor = Color.Transparent
-                    cli363 = 0
-                    Button363.BackColor = Color.Transparent
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli362 = 1
                     Button362.BackColor = Color.Gold
@@ -374,18 +338,6 @@ Partial Public Class Form30
                     cli370 = 1
                     Button370.BackColor = Color.Gold
                 Else
-                    cli370 = 0
-                    Button370.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli371 = 1
-                    Button371.BackColor = Color.Gold
-                    cli370 = 1
-                    Button370.BackColor = Color.Gold
-                Else
-                    cli371 = 0
-                    Button371.BackColor = Color.Transparent
                     cli370 = 0
                     Button370.BackColor = Color.Transparent
                 End If
@@ -457,18 +409,6 @@ Partial Public Class Form30
                     Button377.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli378 = 1
-                    Button378.BackColor = Color.Gold
-                    cli377 = 1
-                    Button377.BackColor = Color.Gold
-                Else
-                    cli378 = 0
-                    Button378.BackColor = Color.Transparent
-                    cli377 = 0
-                    Button377.BackColor = Color.Transparent
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli376 = 1
                     Button376.BackColor = Color.Gold
@@ -531,18 +471,6 @@ Partial Public Class Form30
                     cli384 = 1
                     Button384.BackColor = Color.Gold
                 Else
-                    cli384 = 0
-                    Button384.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli385 = 1
-                    Button385.BackColor = Color.Gold
-                    cli384 = 1
-                    Button384.BackColor = Color.Gold
-                Else
-                    cli385 = 0
-                    Button385.BackColor = Color.Transparent
                     cli384 = 0
                     Button384.BackColor = Color.Transparent
                 End If
@@ -614,18 +542,6 @@ Partial Public Class Form30
                     Button391.BackColor = Color.Transparent
                 End If
 
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli392 = 1
-                    Button392.BackColor = Color.Gold
-                    cli391 = 1
-                    Button391.BackColor = Color.Gold
-                Else
-                    cli392 = 0
-                    Button392.BackColor = Color.Transparent
-                    cli391 = 0
-                    Button391.BackColor = Color.Transparent
-                End If
-
                 If FontDialog1.Font.Underline Then
                     cli390 = 1
                     Button390.BackColor = Color.Gold
@@ -688,18 +604,6 @@ Partial Public Class Form30
                     cli398 = 1
                     Button398.BackColor = Color.Gold
                 Else
-                    cli398 = 0
-                    Button398.BackColor = Color.Transparent
-                End If
-
-                If FontDialog1.Font.Style.ToString = "Bold, Italic" Then
-                    cli399 = 1
-                    Button399.BackColor = Color.Gold
-                    cli398 = 1
-                    Button398.BackColor = Color.Gold
-                Else
-                    cli399 = 0
-                    Button399.BackColor = Color.Transparent
                     cli398 = 0
                     Button398.BackColor = Color.Transparent
                 End If
