@@ -12,7 +12,6 @@ Public Class Form214
     Dim kk5, kk4, kk3, kk2, kk1, taab, bba As Integer
     Dim boi As String
     Dim dtt1 As String
-    Dim cr11, cr12 As Integer
     Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles ToolStripButton11.Click
         Me.Close()
     End Sub
@@ -139,39 +138,6 @@ Public Class Form214
     End Sub
 
 
-    Sub lap_datagridveiw1()
-        Try
-            cr11 = -1
-            ' The loop ends when the index passes the last row and the exception is swallowed.
-            ' cr11 ends as the number of non-empty cells minus one, or -1 when every cell is
-            ' blank.
-            For i = 0 To 1000
-                If (CStr(DataGridView1.Rows(i).Cells(0).Value) <> "") Then
-                    cr11 = cr11 + 1
-                End If
-
-            Next
-
-        Catch ex As Exception
-
-        End Try
-    End Sub
-    Sub lap_datagridveiw2()
-        Try
-            cr12 = -1
-            ' As in lap_datagridveiw1, the out-of-range exception is what ends this scan.
-            For i = 0 To 10000000
-                If (CStr(DataGridView2.Rows(i).Cells(0).Value) <> "") Then
-                    cr12 = cr12 + 1
-                End If
-
-            Next
-
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
     Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String)
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
@@ -200,8 +166,6 @@ Public Class Form214
 
     Sub updatee(ByVal t1 As Integer)
         Try
-            lap_datagridveiw1()
-            lap_datagridveiw2()
             ' This empties the whole table, both lists, before the grids are written back. If the
             ' delete fails, its message is shown and nothing below is inserted.
             delet_record1("libraa15")
