@@ -248,12 +248,8 @@ Partial Public Class Form213
             "", "", "", "", "", "", "", "", "", "",
             "", "", "", "")
 
-            Try
-                ' Every grid row is saved except the new-row placeholder.
-                du2 = DataGridView2.Rows.Count - 1
-            Catch ex As Exception
-                du2 = 0
-            End Try
+            ' Every grid row is saved except the new-row placeholder.
+            du2 = DataGridView2.Rows.Count - 1
             For v = 0 To du2
                 If DataGridView2.Rows(v).IsNewRow Then Continue For
 
@@ -288,11 +284,7 @@ Partial Public Class Form213
                     "", "", "", "", "", "", "", "", "", "",
                     "")
             Next
-            Try
-                du1 = DataGridView1.Rows.Count - 1
-            Catch ex As Exception
-                du1 = 0
-            End Try
+            du1 = DataGridView1.Rows.Count - 1
             For m = 0 To du1
                 If DataGridView1.Rows(m).IsNewRow Then Continue For
 
@@ -432,11 +424,7 @@ Partial Public Class Form213
             "", "", "", "", "", "", "", "", "", "",
             "", "", "", "")
 
-            Try
-                du2 = DataGridView2.Rows.Count - 1
-            Catch ex As Exception
-                du2 = 0
-            End Try
+            du2 = DataGridView2.Rows.Count - 1
             For v = 0 To du2
                 If DataGridView2.Rows(v).IsNewRow Then Continue For
 
@@ -469,11 +457,7 @@ Partial Public Class Form213
                     "", "", "", "", "", "", "", "", "", "",
                     "")
             Next
-            Try
-                du1 = DataGridView1.Rows.Count - 1
-            Catch ex As Exception
-                du1 = 0
-            End Try
+            du1 = DataGridView1.Rows.Count - 1
             For m = 0 To du1
                 If DataGridView1.Rows(m).IsNewRow Then Continue For
 
