@@ -54,15 +54,15 @@ Partial Public Class Form231
                     ' When editing, a match in the item's own column can be the item itself, so
                     ' its serial decides the result.
                     If kk191 >= 0 Then
-                        ' Only the last matching row is compared with serr. With a single match,
-                        ' kk191 = 0 reads that row.
+                        ' A code held by several items is taken. With a single match, kk191 = 0
+                        ' reads that row and its serial is compared with serr.
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191("serial")
                         ' The code belongs to the item being edited, so the other two columns must
                         ' still be checked. These queries do not leave out serr, so a match in the
                         ' item's own other columns also gives "y". Example: editing serial 12
                         ' whose mnumber is t1 returns "y" if item 7 has t1 in trem11.
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where trem10 = @t1 or trem11 = @t1 "
                             data_adapter191 = New SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -134,7 +134,7 @@ Partial Public Class Form231
                         ' The serial value is assigned to an Integer. A value that cannot convert
                         ' throws into the Catch.
                         serial_kk191 = data_row191("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where mnumber = @t1 or trem11 = @t1 "
                             data_adapter191 = New SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -201,7 +201,7 @@ Partial Public Class Form231
                     If kk191 >= 0 Then
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where mnumber = @t1 or trem10 = @t1 "
                             data_adapter191 = New SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
