@@ -82,8 +82,11 @@ Partial Public Class Form231
                     Dim param As New SqlClient.SqlParameter("@photo", SqlDbType.VarBinary, image.Length, ParameterDirection.Input, False, CType(0, [Byte]), CType(0, [Byte]), Nothing, DataRowVersion.Current, image)
                     CM_sta41.Parameters.Add(param)
                     conn41.Open()
-                    CM_sta41.ExecuteNonQuery()
-                    conn41.Close()
+                    Try
+                        CM_sta41.ExecuteNonQuery()
+                    Finally
+                        conn41.Close()
+                    End Try
                 End If
 
 
