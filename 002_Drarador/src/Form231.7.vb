@@ -115,19 +115,20 @@ Partial Public Class Form231
 
                 ProgressBar1.Value = 100
             ElseIf kk3 = 0 Then
-                ' The query is run again by the old name to decide between a plain update (mokr =
-                ' 0) and a merge (mokr = 1).
+                ' The query is run by the new name to decide between a plain update (mokr =
+                ' 0) and a merge (mokr = 1). A change of letter case only finds this warehouse
+                ' itself, so it stays a plain update.
                 ProgressBar1.Value = 30
                 query3 = "select * from stores1 where sname = @name "
                 data_adapter3 = New SqlClient.SqlDataAdapter(query3, CSUD)
-                add_name_param(n_storname)
+                add_name_param(pp)
                 data_set3 = New DataSet
                 data_adapter3.Fill(data_set3)
                 kk3 = data_set3.Tables(0).Rows.Count - 1
                 ' Cancel leaves before the log entry or any write, so nothing has changed yet at
                 ' that point. If close_lan is not 1, 2 or 3, mokr is not set here and keeps
                 ' whatever value it already held.
-                If kk3 >= 1 Then
+                If kk3 >= 0 AndAlso UCase(pp) <> UCase(n_storname) Then
                     If close_lan = "1" Then
                         If MessageBox.Show("هذا الاسم مستخدم في مستودع آخر إذا أردت دمج المستودعين الحالي مع المستودع السابق اضغط على الزر موافق للمتابعة ، أو إلغاء الأمر للتراجع ", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> DialogResult.OK Then
                             TextBox5.[Select]()
@@ -171,12 +172,12 @@ Partial Public Class Form231
                 End If
                 ProgressBar1.Value = 50
                 ' mokr = 0 updates the row identified by ser_lode in place. mokr = 1 removes the
-                ' row n_storid instead. In both cases, the rename steps below still run whenever
-                ' the name changed.
+                ' row with the old name n_storname instead. In both cases, the rename steps below
+                ' still run whenever the name changed.
                 If mokr = 0 Then
                     update_record1("stores1", TextBox37.Text.Trim, TextBox5.Text.Trim, TextBox22.Text.Trim, ch1, TextBox26.Text.Trim, ComboBox13.Text, ComboBox14.Text, ser_lode)
                 ElseIf mokr = 1 Then
-                    del_store(n_storid)
+                    del_store(n_storname)
                 End If
                 ProgressBar1.Value = 75
                 ' The rename is applied only when the name differs. Every table is read by the old
