@@ -614,7 +614,9 @@ Partial Public Class Form231
             ' Image.FromFile throws if the file under pp1 is missing. The outer Catch then skips
             ' everything below, including the DataGridView5 reset. The loaded image keeps the file
             ' open while PictureBox3 holds it.
+            Dim oldImg As Image = PictureBox3.Image
             PictureBox3.Image = Image.FromFile(pht)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             picok = "n"
 
             DataGridView5.Rows.Clear()
