@@ -179,7 +179,9 @@ Partial Public Class Form231
 
         ' pp1 is joined directly to the file name, so it must already end with a path separator.
         pht = pp1 & "wph.jpg"
+        Dim oldImg As Image = PictureBox3.Image
         PictureBox3.Image = Image.FromFile(pht)
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         ' "n" marks that no picture has been chosen yet; the placeholder image shown above is not
         ' one.
         picok = "n"
@@ -508,6 +510,7 @@ Partial Public Class Form231
             Dim noma As String = DataGrid2.Item(yy, 1).ToString.Trim
 
             query3 = "select * from stores1 where sname = @sname"
+            If close_lan = "2" Then query3 = "select * from stores1 where sname1 = @sname"
             data_adapter3 = New SqlClient.SqlDataAdapter(query3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@sname", noma)
             data_set3 = New DataSet()
