@@ -324,106 +324,107 @@ Partial Public Class Form233
         r4 = DataGrid1.CurrentCell.RowNumber
         ' An empty menu text means no row has given it a caption, so the click does nothing.
         If MenuItem1.Text = "" Then Exit Sub
+        Dim dkind As String = DataGrid1.Item(r4, 3).ToString
 
-        ' The tests run in order and the first match wins. Each reads the kind from column 6 of
-        ' DataGridView1 at a fixed row, while the document number comes from column 4 of the
-        ' selected DataGrid1 row.
-        If DataGridView1.Item(6, 3).Value = "دفع" Then
+        ' The tests run in order and the first match wins. Each reads the kind from column 3 of
+        ' the selected DataGrid1 row, while the document number comes from column 4 of the
+        ' same row.
+        If dkind = "دفع" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form6
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 3).Value = "قبض" Then
+        If dkind = "قبض" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form8
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 3).Value = "قيد" Then
+        If dkind = "قيد" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form120
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 5).Value = "يومية" Then
+        If dkind = "يومية" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form9
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 7).Value = "ميزانية" Then
+        If dkind = "ميزانية" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form14
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 7).Value = "افتتاحي" Then
+        If dkind = "افتتاحي" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form20
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 7).Value = "أول مدة" Then
+        If dkind = "أول مدة" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form80
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 8).Value = "شراء آجل" Then
+        If dkind = "شراء آجل" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form115
             ' The shared number is already set and the window already constructed when the
             ' purchase permission check runs. A refusal returns without showing it.
-            If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه") : Exit Sub
+            If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه") : d23.Dispose() : Exit Sub
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 9).Value = "شراء نقدي" Then
+        If dkind = "شراء نقدي" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form115
-            If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه") : Exit Sub
+            If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه") : d23.Dispose() : Exit Sub
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 8).Value = "مبيع آجل" Then
+        If dkind = "مبيع آجل" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form103
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 9).Value = "مبيع نقدي" Then
+        If dkind = "مبيع نقدي" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form103
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 12).Value = "مناقلة إدخال" Or DataGridView1.Item(6, 12).Value = "مناقلة إخراج" Then
+        If dkind = "مناقلة إدخال" Or dkind = "مناقلة إخراج" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form66
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 14).Value = "مرتجع شراء آجل" Then
+        If dkind = "مرتجع شراء آجل" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form241
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 14).Value = "مرتجع مبيع آجل" Then
+        If dkind = "مرتجع مبيع آجل" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form176
             d23.Show()
             Exit Sub
         End If
 
-        If DataGridView1.Item(6, 15).Value = "مرتجع شراء نقدي" Then
+        If dkind = "مرتجع شراء نقدي" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form241
             d23.Show()
             Exit Sub
         End If
-        If DataGridView1.Item(6, 15).Value = "مرتجع مبيع نقدي" Then
+        If dkind = "مرتجع مبيع نقدي" Then
             number = DataGrid1.Item(r4, 4).ToString
             Dim d23 As New Form176
             d23.Show()
