@@ -49,12 +49,14 @@ Partial Public Class Form233
             r1_nd = -1
             DataGridView1.Rows.Clear()
             Try
-                If CheckBox3.Checked = True Then
+                Dim cname As String = If(CheckBox3.Checked, current_item_table(Label26.Text.Trim), "")
+                If CheckBox3.Checked = True AndAlso cname <> "" Then
                     Dim stemp35, stemp36, stemp37, stemp38, stemp39 As String
-                    ' This cleanup runs before name1, fdate and edate are set further down. It
-                    ' works on the table and dates left from the previous search, and on the first
-                    ' search it uses whatever those fields hold then.
-                    strSQL3 = "select * from " & name1 & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
+                    ' This cleanup runs before name1, fdate and edate are set further down, so it
+                    ' looks up the table of the item in Label26 and reads the dates from the pickers.
+                    Dim cfdate As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+                    Dim cedate As String = Format(DateTimePicker2.Value, "yyyy/MM/dd")
+                    strSQL3 = "select * from " & cname & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                     data_set3 = New DataSet()
                     data_adapter3.Fill(data_set3)
@@ -62,9 +64,9 @@ Partial Public Class Form233
                     For i = 0 To kk3
                         data_row3 = data_set3.Tables(0).Rows(i)
                         stemp39 = CType(data_row3("serial"), String)
-                        delet_record1(name1, "serial", stemp39)
+                        delet_record1(cname, "serial", stemp39)
                     Next
-                    strSQL3 = "select * from " & name1 & " WHERE bdate >= '" & fdate & "' and bdate <= '" & edate & "' order by bdate ASC ,orderz ASC "
+                    strSQL3 = "select * from " & cname & " WHERE bdate >= '" & cfdate & "' and bdate <= '" & cedate & "' order by bdate ASC ,orderz ASC "
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                     data_set3 = New DataSet()
                     data_adapter3.Fill(data_set3)
@@ -89,7 +91,7 @@ Partial Public Class Form233
                                 data_adapter4.Fill(data_set4)
                                 kk4 = data_set4.Tables(0).Rows.Count - 1
                                 If kk4 < 0 Then
-                                    delet_record1(name1, "serial", stemp39)
+                                    delet_record1(cname, "serial", stemp39)
                                     Continue For
                                 End If
                             End If
@@ -97,6 +99,7 @@ Partial Public Class Form233
                     Next
                 End If
             Catch ex As Exception
+                Throw
             End Try
             update_mat(Label26.Text)
             Up_date_mat(Label26.Text, 1)
@@ -400,4 +403,12 @@ Partial Public Class Form233
         Catch ex As Exception
         End Try
     End Sub
+    Private Function current_item_table(ByVal item As String) As String
+        Dim dt As New DataTable()
+        Dim da As New SqlDataAdapter("select * from treetable1 where mnumber = @d AND mchek = 1 or mnumber = @d AND mchek = 4 or mnumber = @d AND mchek = 5 or mnumber = @d AND mchek = 6", CSUD)
+        da.SelectCommand.Parameters.AddWithValue("@d", item)
+        da.Fill(dt)
+        If dt.Rows.Count <> 1 Then Return ""
+        Return Modify_table(Modify_table(Modify_table(CType(dt.Rows(0)("mcom"), String))))
+    End Function
 End Class
