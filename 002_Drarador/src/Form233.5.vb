@@ -87,6 +87,7 @@ Partial Public Class Form233
                 ' Form115 is already constructed here, but it is never shown when ubuys is "0".
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    Form_added2.Dispose()
                     Exit Sub
                 End If
                 Form_added2.Show()
