@@ -133,7 +133,7 @@ Partial Public Class Form233
                     ListBox2.Items.Clear()
                     ListBox2.Visible = False
                     TextBox2.Focus()
-                    TextBox1.SelectAll()
+                    TextBox2.SelectAll()
                     Exit Sub
                 End If
                 ' Exactly one store found means the typed text is replaced by its full name and no
