@@ -197,9 +197,10 @@ Public Class Form239
             oCmd.Connection.Open()
             SqlCommaa.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the caller cannot tell whether the update
-            ' ran.
+            ' Errors are shown here and rethrown, so the caller can tell that the update did not
+            ' run.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5173")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -229,8 +230,9 @@ Public Class Form239
             sqlInsertCmmStr.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the caller goes on as if the insert ran.
+            ' Errors are shown here and rethrown, so the caller stops when the insert fails.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5172")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -298,6 +300,7 @@ Public Class Form239
                 ' still reloaded.
                 If Label6.Text <> "N" Then
                     delet_record1("libraa24", "taa01", Label6.Text)
+                    Label6.Text = "N"
                 End If
 
                 MsgBox("لقد تم حذف التطبيق بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -323,8 +326,9 @@ Public Class Form239
             oCmd.Connection.Open()
             SqlCommand30.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown here and not rethrown.
+            ' Errors are shown here and rethrown.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5174")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -393,9 +397,10 @@ Public Class Form239
             For Each ItemS As ListViewItem In Me.ListView2.SelectedItems
                 Dim N1 As String = ItemS.SubItems(1).Text.Trim
                 ' With several rows selected, the last one wins. With none, V7 stays Nothing, and
-                ' the query below then looks for "".
+                ' the fields and Label6 are left as they are.
                 V7 = ItemS.SubItems(2).Text.Trim
             Next
+            If V7 Is Nothing Then Exit Sub
 
             ' Label6 takes the id before the row is read, so Save updates this id even if no row
             ' is found.
