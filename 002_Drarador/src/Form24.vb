@@ -196,7 +196,14 @@ Public Class Form24
             conn.Open()
             tableName = nameCmd.ExecuteScalar()
         End Using
-        If tableName Is Nothing OrElse IsDBNull(tableName) Then Exit Sub
+        If tableName Is Nothing OrElse IsDBNull(tableName) Then
+            ' Clear the shown values so confirming cannot write another account's balance.
+            Label6.Text = ""
+            Label9.Text = ""
+            Label7.Text = ""
+            ex = 1
+            Exit Sub
+        End If
         ' <= includes entries dated on the chosen day. The date goes in as "yyyy/MM/dd" text.
         strSQL = "select * from " & CStr(tableName) & " WHERE dedate <= @date1"
         Dim data_adapter = New SqlClient.SqlDataAdapter(strSQL, CSUD)
@@ -220,8 +227,8 @@ Public Class Form24
         End If
         Label9.Text = ""
         Label7.Text = ""
-        ' Reset before the lookup. When fra returns earlier (empty name or unknown table), ex
-        ' keeps its earlier value.
+        ' Reset before the lookup. When fra returns earlier for an empty name, ex keeps its
+        ' earlier value.
         ex = 0
         strSQL = "select * from bchek where acount = @acount"
         data_adapter = New SqlClient.SqlDataAdapter(strSQL, CSUD)
