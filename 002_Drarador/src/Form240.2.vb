@@ -396,10 +396,11 @@ Partial Public Class Form240
             coloring_rows_DataGridView(DataGridView2)
             ' Numbering runs after the sort, so row numbers follow the sorted order.
             Call AutoNumberDataGridRows(DataGridView2)
-            ' The summary grid is filled by index. Row i2 exists only because each earlier pass
+            ' The card rows are filled by index. Row i2 exists only because each earlier pass
             ' added exactly one row. The first row is cash and is taken from Label12, so the
-            ' labels above must be set before this loop. The loop stops at the first empty card
-            ' name, which relies on slots being filled in order from card1.
+            ' labels above must be set before this loop. Empty card names are skipped, which
+            ' relies on slots being filled in order from card1. The credit row goes after the
+            ' last row added.
             For i2 As Integer = 0 To 13
                 If i2 = 0 Then
                     DataGridView1.Rows.Add()
@@ -408,7 +409,7 @@ Partial Public Class Form240
                     DataGridView1.Rows(i2).Cells("Column22").Value = Label12.Text
                 ElseIf i2 = 1 Then
                     If card1 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card1
@@ -417,7 +418,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 2 Then
                     If card2 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card2
@@ -426,7 +427,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 3 Then
                     If card3 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card3
@@ -435,7 +436,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 4 Then
                     If card4 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card4
@@ -444,7 +445,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 5 Then
                     If card5 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card5
@@ -453,7 +454,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 6 Then
                     If card6 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card6
@@ -462,7 +463,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 7 Then
                     If card7 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card7
@@ -471,7 +472,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 8 Then
                     If card8 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card8
@@ -480,7 +481,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 9 Then
                     If card9 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card9
@@ -489,7 +490,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 10 Then
                     If card10 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card10
@@ -498,7 +499,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 11 Then
                     If card11 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card11
@@ -507,7 +508,7 @@ Partial Public Class Form240
                     End If
                 ElseIf i2 = 12 Then
                     If card12 = "" Then
-                        Exit For
+                        Continue For
                     Else
                         DataGridView1.Rows.Add()
                         DataGridView1.Rows(i2).Cells("Column20").Value = card12
@@ -515,10 +516,10 @@ Partial Public Class Form240
                         DataGridView1.Rows(i2).Cells("Column22").Value = amount12
                     End If
                 ElseIf i2 = 13 Then
-                    DataGridView1.Rows.Add()
-                    DataGridView1.Rows(i2).Cells("Column20").Value = "آجل"
-                    DataGridView1.Rows(i2).Cells("Column21").Value = ""
-                    DataGridView1.Rows(i2).Cells("Column22").Value = Label17.Text
+                    Dim r13 As Integer = DataGridView1.Rows.Add()
+                    DataGridView1.Rows(r13).Cells("Column20").Value = "آجل"
+                    DataGridView1.Rows(r13).Cells("Column21").Value = ""
+                    DataGridView1.Rows(r13).Cells("Column22").Value = Label17.Text
                 End If
             Next
             strSQL2 = ""
