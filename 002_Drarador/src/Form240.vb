@@ -107,8 +107,8 @@ Partial Public Class Form240
                     ' keeps only the precision that format produces.
                     ckn1 = CDbl(ckn1.ToString(countn))
                     ' Each row opens its own connection. A failed row is reported inside
-                    ' update_record15 and does not stop the loop, and the success message below
-                    ' still appears.
+                    ' update_record15 and then stops the loop, so the success message below
+                    ' does not appear.
                     update_record15("bill2", "bill123", ckn1, "serial", data_row5("serial"))
                 Next i5
                 MsgBox("تم التحديث بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
@@ -142,6 +142,7 @@ Partial Public Class Form240
             oCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5494")
+            Throw
         Finally
             ' Runs on every path, including when Open itself fails.
             oCmd.Connection.Close()
