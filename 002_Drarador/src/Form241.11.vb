@@ -235,7 +235,7 @@ Partial Public Class Form241
                     name2 = Modify_table(name2)
 
                     k_name1 = "شراء نقدي"
-                    k_name2 = "شراء نقدي"
+                    k_name2 = "شراء آجل"
 
                     strSQL13 = "select * from " & name2 & " where bkind = '" & _
                         k_name1 & "' and unite = @t4 or bkind = '" & k_name2 & "' and unite = @t4 order by bdate,orderz"
