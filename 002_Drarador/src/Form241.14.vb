@@ -91,12 +91,11 @@ Partial Public Class Form241
             total = Val(Label16.Text)
 
 
-            Label34.Text = CDbl(FtotalNew.ToString(countn))
-
             ' Example: Label22 500 and Label23 50 give Label14 450; with Label16 30 this is 480,
             ' and with TextBox6 20 TextBox17 shows 460.
             Label24.Text = (Val(Label14.Text) + Val(Label16.Text))
             FtotalNew = Val(Label24.Text) - Val(TextBox6.Text.Trim)
+            Label34.Text = CDbl(FtotalNew.ToString(countn))
             dooooo = 2
             TextBox17.Text = CDbl(FtotalNew.ToString(countn))
         Catch ex As Exception
