@@ -74,7 +74,7 @@ Partial Public Class Form241
     ''' <summary>
     ''' Deletes the open purchase-return invoice with its item, account, tax, discount and journal
     ''' entries. prossss1 stays 1 for the whole run, and the Finally block resets it and the cursor,
-    ''' including after either early Return.
+    ''' including after any early Return.
     ''' </summary>
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Try
@@ -106,10 +106,12 @@ Partial Public Class Form241
                 data_set89 = New DataSet()
                 data_adapter89.Fill(data_set89)
                 ' kk89 is the last row index, so it is -1 when the invoice has no bill4 rows and
-                ' the loop below does not run.
+                ' nothing is deleted.
                 kk89 = data_set89.Tables(0).Rows.Count - 1
                 If kk89 >= 0 Then
                     data_row89 = data_set89.Tables(0).Rows(kk89)
+                Else
+                    Return
                 End If
                 ' These account and table names come from the last bill4 row only, so every line
                 ' of one invoice is taken to share them.
