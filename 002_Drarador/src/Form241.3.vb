@@ -88,6 +88,7 @@ Partial Public Class Form241
                 SaveSetting("Drarador", "ranom", "flat55", 1)
 
                 serch1 = "1"
+                serch_name1 = "1"
 
             End If
 
