@@ -115,8 +115,8 @@ Public Class Form246
             bas744 = TextBox5.Text.Trim
             bas745 = bas742 + " - " + bas743 + " - " + bas744
             ' Same column list as the save for all users, but only rows whose uname matches the
-            ' selected user change. If that user has no basics2 row, no row changes and nothing is
-            ' inserted.
+            ' selected user change. If that user has no basics2 row, nothing is saved and
+            ' Update_record02 throws, so no success is reported.
             Call Update_record02("basics2", unamee, "bas740", bas740, "bas741", bas741, "bas742", bas742, "bas743", bas743, "bas744", bas744, "bas745", bas745, "bas746", bas746, "bas761", bas761, "bas762", bas762, "bas763", bas763, "bas764", bas764, "bas774", bas774, "bas787", bas787)
             MsgBox("تمت عملية الحفظ بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             Me.Close()
@@ -148,9 +148,10 @@ Public Class Form246
             oCmd.Connection.Open()
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the caller goes on to its own message and
-            ' closes the form.
+            ' Errors are shown here and rethrown, so the caller does not report success or close
+            ' the form.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5350")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -172,14 +173,19 @@ Public Class Form246
         Next
         ' With a Nothing user name, the update matches only rows whose uname is an empty string.
         cmd.Parameters.AddWithValue("@uname", If(tt1, ""))
+        Dim n As Integer = -1
         Try
             oCmd.Connection.Open()
-            cmd.ExecuteNonQuery()
+            n = cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5350")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
+        If n = 0 Then
+            Throw New Exception("لا يوجد سجل لهذا المستخدم، لم يتم الحفظ")
+        End If
     End Sub
 
     Private Sub Form246_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -382,13 +388,14 @@ Public Class Form246
                 Else
                     CheckBox1.Checked = False
                 End If
-                If Val(bas764) = "0" Then
+                If Val(data_row3("bas764")) = "0" Then
                     RadioButton3.Checked = True
-                ElseIf Val(bas764) = "1" Then
+                ElseIf Val(data_row3("bas764")) = "1" Then
                     RadioButton2.Checked = True
-                ElseIf Val(bas764) = "2" Then
+                ElseIf Val(data_row3("bas764")) = "2" Then
                     RadioButton1.Checked = True
                 End If
+                TextBox7.Text = If(Val(data_row3("bas774")) > 0, Val(data_row3("bas774")), 50)
                 If Val(data_row3("bas763")) = 1 Then
                     CheckBox2.Checked = True
                 Else
