@@ -50,6 +50,10 @@ Public Class Form247
     ''' writes nothing to the first database.
     ''' </summary>
     Dim ssave_n As String
+    ''' <summary>
+    ''' True when the last insert_record1 call wrote its row.
+    ''' </summary>
+    Dim insert_ok1 As Boolean
 
     ''' <summary>
     ''' Label23 is rebuilt from both boxes, so an edit to either one refreshes it.
@@ -430,9 +434,9 @@ Public Class Form247
     End Sub
 
     Private Sub TextBox3_Leave(sender As Object, e As EventArgs) Handles TextBox3.Leave
-        ' This fires only when the mobile is empty, since an empty text's length is never 9. A
-        ' non-empty number of any length passes. Focus is put back into the box.
-        If TextBox3.Text.Trim = "" AndAlso Val(TextBox3.Text.Trim.Length) <> 9 Then
+        ' This fires when a non-empty mobile is not 9 characters long. An empty mobile passes.
+        ' Focus is put back into the box.
+        If TextBox3.Text.Trim <> "" AndAlso Val(TextBox3.Text.Trim.Length) <> 9 Then
             MsgBox("الرجاء التاكد من رقم الجوال", 64 + 524288, "تنبيه")
             TextBox3.Select()
             TextBox3.Focus()
@@ -488,6 +492,7 @@ Public Class Form247
                           "", "", "", "", "", "", "", "", "", "",
                           "", "", "", "", "", "", "", "", "", "",
                           "", "", "")
+                If Not insert_ok1 Then Exit Sub
 
                 ' Lets pending UI messages run between the database writes and the reset.
                 Application.DoEvents()
@@ -504,7 +509,7 @@ Public Class Form247
                                "taa08", TextBox1.Text.Trim, "taa09", TextBox16.Text.Trim, "taa10", TextBox3.Text.Trim, "taa11", TextBox4.Text.Trim, "taa12",
                                TextBox5.Text.Trim, "taa13", TextBox6.Text.Trim, "taa14", ComboBox4.Text.Trim, "taa15", TextBox14.Text.Trim, "taa16", TextBox13.Text.Trim,
                                "taa17", TextBox15.Text.Trim, "taa18", ComboBox5.Text.Trim, "taa19", ComboBox6.Text.Trim, "taa20", TextBox10.Text.Trim, "taa21", TextBox11.Text.Trim,
-                               "taa22", TextBox12.Text.Trim, "taa23", Label23.Text.Trim, "taa25", Master_acc_code)
+                               "taa22", TextBox12.Text.Trim, "taa23", Label23.Text.Trim, "taa24", Master_acc_code)
 
             End If
 
@@ -527,7 +532,7 @@ Public Class Form247
                                "taa08", TextBox1.Text.Trim, "taa09", TextBox16.Text.Trim, "taa10", TextBox3.Text.Trim, "taa11", TextBox4.Text.Trim, "taa12",
                                TextBox5.Text.Trim, "taa13", TextBox6.Text.Trim, "taa14", ComboBox4.Text.Trim, "taa15", TextBox14.Text.Trim, "taa16", TextBox13.Text.Trim,
                                "taa17", TextBox15.Text.Trim, "taa18", ComboBox5.Text.Trim, "taa19", ComboBox6.Text.Trim, "taa20", TextBox10.Text.Trim, "taa21", TextBox11.Text.Trim,
-                               "taa22", TextBox12.Text.Trim, "taa23", Label23.Text.Trim, "taa25", Master_acc_code)
+                               "taa22", TextBox12.Text.Trim, "taa23", Label23.Text.Trim, "taa24", Master_acc_code)
         Catch ex As Exception
 
         End Try
@@ -638,7 +643,9 @@ Public Class Form247
             Next
             oCmdToExecute.CommandText = "insert into " & table_name & " values ( " & String.Join(",", names) & ")"
             oCmdToExecute.ExecuteNonQuery()
+            insert_ok1 = True
         Catch excpt As Exception
+            insert_ok1 = False
             MsgBox(excpt.Message, 48, "DorroRio - A5362")
         Finally
             oCmd.Connection.Close()
@@ -829,7 +836,7 @@ Public Class Form247
 
                 ToolStripTextBox1.Text = Val(data_row3("taa01"))
                 lode_ser1 = Val(data_row3("serial"))
-                lode_ser2 = Val(data_row3("taa27"))
+                lode_ser2 = data_row3("taa27").ToString
                 ToolStripComboBox2.Text = data_row3("taa02")
                 ToolStripLabel3.Text = data_row3("taa03")
                 ToolStripLabel4.Text = data_row3("taa04")
