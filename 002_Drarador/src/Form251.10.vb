@@ -277,7 +277,7 @@ Partial Public Class Form251
                 With Me.DataGridView1
                     Dim S0 As String = .Rows(i).Cells(0).Value
                     Dim s1 As String = .Rows(i).Cells(1).Value
-                    If S0.Trim <> "" Or s1.Trim <> "" Then
+                    If Trim(S0) <> "" Or Trim(s1) <> "" Then
                         cr12 += 1
                         cr11 = i
                     End If
