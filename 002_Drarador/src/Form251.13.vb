@@ -367,6 +367,9 @@ Partial Public Class Form251
                     es = ss * 1
                     tt = ss00 * 1
                 ElseIf t3 = h2 Then
+                    If h5 <= 0 Then
+                        h5 = "1"
+                    End If
                     es = ss / h5
                     eps1 = ul / h5
                     eps2 = ll / h5
@@ -378,6 +381,9 @@ Partial Public Class Form251
                     es = ss / h5
                     tt = ss00 / h5
                 ElseIf t3 = h3 Then
+                    If h6 <= 0 Then
+                        h6 = "1"
+                    End If
                     es = ss / h6
                     eps1 = ul / h6
                     eps2 = ll / h6
