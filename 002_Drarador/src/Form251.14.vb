@@ -782,7 +782,7 @@ Partial Public Class Form251
 
                 '-----------------------------------------------------------------
 
-                Insert_record1(box1, CDbl(TextBox16.Text.Trim), 0, TextBox2.Text.Trim, declL1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", "z", d_mklfa, eeee1, 0,
+                Insert_record1(box1, eeee1, 0, TextBox2.Text.Trim, declL1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", "z", d_mklfa, CDbl(TextBox16.Text.Trim), 0,
                                ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                                "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
 
@@ -868,7 +868,7 @@ Partial Public Class Form251
                         Insert_record1(bank1_acc, 0, per_ss, per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, C_mklfa, 0, eeee1,
                       ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                       "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, per_ss, 0, cus_card2, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, eeee1, 0,
+                        Insert_record1(bank1_Commission, per_ss, 0, card_acc1, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, eeee1, 0,
           ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
           "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
 
@@ -929,7 +929,7 @@ Partial Public Class Form251
                     '--------------------------------------------------------------------------------
                     If per_ss > 0 Then
                         '--------------------------------------------------------------
-                        Insert_record1(bank2_acc, 0, per_ss, per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, C_mklfa, 0, eeee1,
+                        Insert_record1(bank2_acc, 0, per_ss, per_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, C_mklfa, 0, eeee1,
                         ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                         "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, per_ss, 0, card_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, eeee1, 0,
@@ -1050,7 +1050,7 @@ Partial Public Class Form251
                         '--------------------------------------------------------------
                         Insert_record1(bank1_acc, 0, per_ss, per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, C_mklfa, 0, eeee1, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                                        "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, per_ss, 0, cus_card2, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, eeee1, 0, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
+                        Insert_record1(bank1_Commission, per_ss, 0, card_acc1, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, eeee1, 0, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                                  "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         '---------------------
                         Insert_record9("daily", per_ss, 0, per_acc1, decl, datese,
@@ -1071,7 +1071,7 @@ Partial Public Class Form251
 
                     '---------------------------------------------------
                     Insert_record1(bank2_acc, tqm25, 0, ComboBox7.Text, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, TextBox17.Text.Trim, 0, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                    Insert_record9("daily", tqm25, 0, card_acc2, decl, datese, KIND_A & " " & new_number, "", ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
+                    Insert_record9("daily", tqm25, 0, card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim, 0, TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                     '------------------------------------------
                     If per_bank2 > 0 Then
                         per_ss = tqm25 * per_bank2
@@ -1083,7 +1083,7 @@ Partial Public Class Form251
                     '--------------------------------------------------------------------------------
                     If per_ss > 0 Then
                         '--------------------------------------------------------------
-                        Insert_record1(bank2_acc, 0, per_ss, per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, C_mklfa, 0, eeee1, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
+                        Insert_record1(bank2_acc, 0, per_ss, per_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, C_mklfa, 0, eeee1, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                         "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, per_ss, 0, card_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, 0, orderz, 0, "", 0, d_mklfa, eeee1, 0, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim,
                          "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
