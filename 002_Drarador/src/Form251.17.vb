@@ -467,11 +467,10 @@ go_to:
                 text_41 = 2
                 TextBox41.Text = Val(Label26.Text) + Val(Label25.Text)
                 tut_01 = 2
-                ' CDbl on an empty text box throws. The outer catch then shows the message and the
-                ' summary stays partly updated.
-                Label73.Text = (Val(CDbl(TextBox41.Text.Trim)) - Val(CDbl(TextBox50.Text.Trim)))
+                ' An empty text box counts as zero.
+                Label73.Text = (Val(CDbl(If(TextBox41.Text.Trim = "", "0", TextBox41.Text.Trim))) - Val(CDbl(If(TextBox50.Text.Trim = "", "0", TextBox50.Text.Trim))))
 
-                TextBox17.Text = (Val(CDbl(Label73.Text.Trim)) - Val(CDbl(TextBox51.Text.Trim)))
+                TextBox17.Text = (Val(CDbl(Label73.Text.Trim)) - Val(CDbl(If(TextBox51.Text.Trim = "", "0", TextBox51.Text.Trim))))
 
             End If
             Tut()
