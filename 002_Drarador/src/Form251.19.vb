@@ -40,7 +40,7 @@ Partial Public Class Form251
             End If
             ' With no account given, the per-customer tier reduces to the plain last sale of the
             ' item.
-            If t2 = "" And t3 = "سعرآخر بيع للزبون" Then
+            If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then
                 t3 = "آخر بيع"
 
             End If
