@@ -142,10 +142,7 @@ Partial Public Class Form251
             ElseIf t1 <= 9999999 Then
                 t2 = "0" & t1
             Else
-                If t1 = 99999999 Then
-                Else
-                    t2 = t1
-                End If
+                t2 = t1
             End If
             Return t2
         Catch ex As Exception
@@ -272,7 +269,7 @@ Partial Public Class Form251
                             item.SubItems.Add(data_row3("bill46"))
                         Next
                     End If
-                    strSQL3 = "select * from billt1 where bill65 like '%' + @ba + '%' and bill45 = '1' or bill65 like '%' + @ba + '%' and bill45 = '1' order by bdate DESC"
+                    strSQL3 = "select * from billt1 where bill65 like '%' + @ba + '%' and bill45 = '1' or bill64 like '%' + @ba + '%' and bill45 = '1' order by bdate DESC"
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
                     data_adapter3.SelectCommand.Parameters.AddWithValue("@ba", ba)
                     data_set3 = New DataSet
