@@ -45,6 +45,9 @@ Partial Public Class Form251
                 data_adapter89.Fill(data_set89)
                 ' kk89 is the last row index, and it is -1 when no bill2 row matches.
                 kk89 = data_set89.Tables(0).Rows.Count - 1
+                If kk89 < 0 Then
+                    Exit Sub
+                End If
                 If kk89 >= 0 Then
                     ' Header fields are read from the last line row. After the loop,
                     ' data_row89 points at that same row again, which the bill144 and bill145
