@@ -369,6 +369,7 @@ Partial Public Class Form251
             ToolStripButton2_Click(sender, e)
             save11 = "0"
         Catch ex As Exception
+            save11 = "0"
             ' On a failed save, the payment fields reset to zero and the panel closes so the grid
             ' is usable again.
             TextBox23.Text = ""
