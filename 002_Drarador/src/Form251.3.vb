@@ -156,8 +156,9 @@ Partial Public Class Form251
                             Else
                                 ' A one-digit fraction is read as tenths, so a zero is appended.
                                 ' For "12.5", j2 becomes "50", and the fraction is converted as
-                                ' fifty. The comparison with 9 converts j2 to a number.
-                                If j2 < 9 Then
+                                ' fifty. The comparison with 9 converts j2 to a number. An empty
+                                ' fraction, as in "12.", is left as it is.
+                                If j2 <> "" AndAlso j2 <= 9 Then
                                     j2 = j2 & "0"
                                 End If
                             End If
