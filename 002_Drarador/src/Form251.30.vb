@@ -24,7 +24,7 @@ Partial Public Class Form251
 
 
             ' Mixed values of usella and usellu leave ToolStripButton2 unchanged here. Further
-            ' down the button is enabled unconditionally once the reset gets that far.
+            ' down the button is enabled again, unless both flags are "0", once the reset gets that far.
             If usella = "0" And usellu = "0" Then
                 ToolStripButton2.Enabled = False
 
@@ -440,15 +440,15 @@ Partial Public Class Form251
             Application.DoEvents()
 
             ToolStripLabel5.Visible = False
-            ToolStripButton2.Enabled = True
+            If Not (usella = "0" And usellu = "0") Then ToolStripButton2.Enabled = True
             ToolStripLabel4.Visible = False
 
 
-            ' Only the Arabic credit and cash texts change ToolStripButton10. With the English
-            ' "Credit" or "Cash", or any other text, the button keeps its previous state.
-            If ComboBox1.Text = "آجل" Then
+            ' Only the credit and cash texts, Arabic or English, change ToolStripButton10. With
+            ' any other text the button keeps its previous state.
+            If ComboBox1.Text = "آجل" Or ComboBox1.Text = "Credit" Then
                 ToolStripButton10.Enabled = False
-            ElseIf ComboBox1.Text = "نقدي" Then
+            ElseIf ComboBox1.Text = "نقدي" Or ComboBox1.Text = "Cash" Then
                 ToolStripButton10.Enabled = True
             End If
 
@@ -543,7 +543,9 @@ Partial Public Class Form251
             ' had. Image.FromFile holds the file open for as long as the image is in use.
             Try
                 Dim imgPath As String = pp1 & "wph.jpg"
+                Dim oldImg As Image = PictureBox2.Image
                 PictureBox2.Image = Image.FromFile(imgPath)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             Catch ex As Exception
 
             End Try
@@ -583,9 +585,9 @@ Partial Public Class Form251
                 Label109.Visible = False
                 ComboBox22.Visible = False
             End If
-            ' TextBox46 and ComboBox22 are assigned again here after the block above, so bas752
-            ' and bas753 end up in them whichever branch ran.
-            TextBox46.Text = bas752
+            ' ComboBox22 is assigned again here after the block above, so bas753 ends up in it
+            ' whichever branch ran. TextBox46 gets bas752 again only when bas750 is "1".
+            If bas750 = "1" Then TextBox46.Text = bas752
             Label61.Text = 0
             Label34.Text = 0
             ComboBox22.Text = bas753
