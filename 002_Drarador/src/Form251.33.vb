@@ -165,7 +165,7 @@ Partial Public Class Form251
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
     End Sub
 
