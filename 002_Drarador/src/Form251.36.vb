@@ -9,6 +9,8 @@ Partial Public Class Form251
     Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         Dim sp12 As Integer
         Dim it3, sp3, sp30 As String
+        Static recalc_busy As Boolean
+        If recalc_busy Then Exit Sub
         Try
             ' dg_doo = 2 makes this handler skip its recalculation while other code writes grid
             ' cells.
@@ -35,6 +37,7 @@ Partial Public Class Form251
                 ' Raised before writing the row so the cell writes below skip the recalculation
                 ' instead of re-entering it.
                 dg_doo = 2
+                recalc_busy = True
                 it3 = DataGridView1.Rows(ron).Cells("Column1").Value
                 sp3 = DataGridView1.Rows(ron).Cells("Column2").Value
                 sp30 = DataGridView1.Rows(ron).Cells("Column4").Value
@@ -88,8 +91,11 @@ Partial Public Class Form251
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4617")
         Finally
             ' Runs on every exit, including the early Exit Sub and any exception, so dg_doo is
-            ' always back to 1 when this handler returns.
+            ' always back to 1 when this handler returns. recalc_busy stops the calls raised by
+            ' the writes above before their Finally, which would set dg_doo back to 1 for the
+            ' next write.
             dg_doo = 1
+            recalc_busy = False
         End Try
     End Sub
 
@@ -131,6 +137,7 @@ Partial Public Class Form251
                     ' Declining to create a card clears the member name and zeroes the points.
                     Label78.Text = ""
                     Label82.Text = "0"
+                    TextBox18.Text = "0"
                     per_point1 = "0"
                 End If
             End If
@@ -372,12 +379,14 @@ Partial Public Class Form251
                     If data_row11.Item("taa84") = "" Then
                         MsgBox("الرجاء تعيين حساب مدين مصروف العمولة للمندوب في دليل الموظفين", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc1 = data_row11.Item("taa84")
                     End If
                     If data_row11.Item("taa85") = "" Then
                         MsgBox("الرجاء تعيين حساب دائن مستحق العمولة للمندوب في دليل الموظفين", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc2 = data_row11.Item("taa85")
                     End If
@@ -1063,7 +1072,7 @@ Partial Public Class Form251
                 ' When the probe returns any row or throws, bas01 becomes bas249. Only an empty
                 ' result keeps the bill43 value.
                 Try
-                    strSQL47 = "select * top 1 * from " & t_acc1 & " "
+                    strSQL47 = "select top 1 * from " & t_acc1 & " "
                     data_adapter47 = New System.Data.SqlClient.SqlDataAdapter(strSQL47, CSUD)
                     data_set47 = New System.Data.DataSet
                     data_adapter47.Fill(data_set47)
@@ -1961,7 +1970,7 @@ Partial Public Class Form251
                 ' paypay.
                 tq2 = TextBox16.Text.Trim * TextBox1.Text.Trim
 
-                Insert_record1(box1, CDbl(TextBox16.Text.Trim), "0", TextBox2.Text.Trim, declL1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "z", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                Insert_record1(box1, tq2, "0", TextBox2.Text.Trim, declL1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "z", d_mklfa, CDbl(TextBox16.Text.Trim), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                 Insert_record9("daily", tq2, "0", mtpx, decl, datese, KIND_A & " " & now_number_bill, KIND_A, user_name, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                 Insert_record1(paypay, CDbl(Label102.Text.Trim), "0", user_name, declL2, datese, now_number_bill, KIND_A, TextBox17.Text, TextBox7.Text.Trim, old_orderz, Val(TextBox16.Text), ComboBox4.Text, "z", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
 
@@ -2053,7 +2062,7 @@ Partial Public Class Form251
                     End If
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", per_ss, per_acc1, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, per_ss, "0", card_acc2, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", per_ss, "0", per_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", per_ss, card_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
@@ -2126,7 +2135,7 @@ Partial Public Class Form251
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
                         Insert_record1(bank1_acc, "0", per_ss, per_acc1, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, per_ss, "0", cus_card2, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank1_Commission, per_ss, "0", card_acc1, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", per_ss, "0", per_acc1, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", per_ss, card_acc1, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                     End If
@@ -2146,7 +2155,7 @@ Partial Public Class Form251
                     End If
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", per_ss, per_acc1, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, per_ss, "0", card_acc2, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", per_ss, "0", per_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", per_ss, card_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
