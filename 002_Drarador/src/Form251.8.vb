@@ -17,8 +17,8 @@ Partial Public Class Form251
             Panel3.Visible = False
             CheckBox2.Checked = False
             lap1 = "0"
-            ' mow_data1_row must be a valid row index; otherwise the empty Catch skips every later
-            ' step.
+            ' mow_data1_row must be a valid row index; otherwise the Catch reports the error and only
+            ' re-enables the grid and clears the text box.
             DataGridView1.Rows(mow_data1_row).Cells("Column2").Value = ""
             DataGridView1.Rows(mow_data1_row).Cells("Column1").Value = ""
 
@@ -35,6 +35,9 @@ Partial Public Class Form251
                 DataGridView1.CurrentCell = DataGridView1.Rows(mow_data1_row).Cells("Column2")
             End If
         Catch ex As Exception
+            DataGridView1.Enabled = True
+            TextBox10.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Function Location_i(t1 As String, t2 As String)
