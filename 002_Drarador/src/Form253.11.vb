@@ -265,8 +265,8 @@ Partial Public Class form253
             cr12 = "0"
             For i As Integer = "0" To 1000
                 With DataGridView1
-                    Dim aaa As String = .Rows(i).Cells(0).Value
-                    Dim bbb As String = .Rows(i).Cells(1).Value
+                    Dim aaa As String = Convert.ToString(.Rows(i).Cells(0).Value)
+                    Dim bbb As String = Convert.ToString(.Rows(i).Cells(1).Value)
                     If aaa.Trim <> "" Or bbb.Trim <> "" Then
                         cr12 = cr12 + 1
                         cr11 = i
