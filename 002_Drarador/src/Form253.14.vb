@@ -359,6 +359,7 @@ Partial Public Class form253
                             mu = total1 * 1
                             idtop1 = mnow1 * 1
                         ElseIf t3 = u2 Then
+                            If sub11 <= 0 Then sub11 = "1"
                             mu = total1 / sub11
                             upl = ul / sub11
                             kh = ll / sub11
@@ -371,6 +372,7 @@ Partial Public Class form253
                             mu = total1 / sub11
                             idtop1 = mnow1 / sub11
                         ElseIf t3 = u3 Then
+                            If sub22 <= 0 Then sub22 = "1"
                             mu = total1 / sub22
                             upl = ul / sub22
                             kh = ll / sub22
