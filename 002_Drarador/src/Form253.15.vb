@@ -124,6 +124,7 @@ Partial Public Class form253
             ' The loop runs from 0 to cr11 inclusive, so cr11 is the last grid row index. raes is
             ' "1" only for row 0, and every bill2 row carries it.
             For i = 0 To cr11
+                tot = 0
                 If i = "0" Then
                     raes = "1"
                 Else
@@ -634,7 +635,7 @@ Partial Public Class form253
                         ' The fee is credited to the bank account and debited to its commission
                         ' account, with a matching daily debit and credit pair.
                         Insert_record1(bank1_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, CStr(per_ss), "0", cus_card2, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank1_Commission, CStr(per_ss), "0", card_acc1, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
@@ -673,7 +674,7 @@ Partial Public Class form253
                     End If
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, CStr(per_ss), "0", card_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
@@ -746,7 +747,7 @@ Partial Public Class form253
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
                         Insert_record1(bank1_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, CStr(per_ss), "0", cus_card2, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank1_Commission, CStr(per_ss), "0", card_acc1, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
@@ -757,7 +758,7 @@ Partial Public Class form253
                     cus_card1 = " دفعة مقدمة لفاتورة دفعتين  رقم التفويض(" & TextBox24.Text.Trim & ")"
                     cus_card2 = " عمولة دفعة مقدمة لفاتورة دفعتين رقم التفويض(" & TextBox24.Text.Trim & ")"
                     Insert_record1(bank2_acc, CStr(tqm25), "0", ComboBox7.Text, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                    Insert_record9("daily", CStr(tqm25), "0", card_acc2, decl, datese, KIND_A & " " & new_number, "", ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
+                    Insert_record9("daily", CStr(tqm25), "0", card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                     If per_bank2 > 0 Then
                         per_ss = (tqm25 * per_bank2)
                         per_ss = Format(per_ss, countn)
@@ -767,7 +768,7 @@ Partial Public Class form253
 
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, CStr(per_ss), "0", card_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
