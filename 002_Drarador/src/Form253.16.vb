@@ -251,8 +251,7 @@ Partial Public Class form253
                 ' values. For number 42 and name "Paint", the twelfth value is "42 Paint Paint".
                 Call Insert_record101("mklfa", value11, msg, 1, qpass, 0, "", 1, 1, "", msg, "", value11 & " " & msg & " " & msg, "", "", "", "", "", "", "", "")
                 If close_lan = "1" Or close_lan = "3" Then
-                    ' Both branches use the same query. Either list is refilled from mklfa2,
-                    ' whichever language is in use.
+                    ' Both branches use the same query.
                     query20 = "select * from mklfa where mklfa8 =1 order by mklfa2 asc"
 
                 ElseIf close_lan = "2" Then
@@ -277,10 +276,10 @@ Partial Public Class form253
                         ComboBox19.Items.Add("")
                         ComboBox20.Items.Add("")
                     End If
-                    ' Both lists get the same mklfa2 text in the same order, so an index means the
-                    ' same entry in either list.
+                    ' ComboBox19 gets mklfa2 and ComboBox20 mklfa10 from the same row, so an index
+                    ' means the same entry in either list.
                     ComboBox19.Items.Add(data_row20.Item("mklfa2"))
-                    ComboBox20.Items.Add(data_row20.Item("mklfa2"))
+                    ComboBox20.Items.Add(data_row20.Item("mklfa10"))
                 Next i
             End If
         Catch ex As Exception
