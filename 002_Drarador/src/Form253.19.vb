@@ -3,26 +3,33 @@ Partial Public Class form253
 
     Dim Pvat As String
     Dim tut_01 As Integer
+    Dim tut_on As Boolean
 
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents Label25 As System.Windows.Forms.Label
 
     Private Sub Tut()
         Dim per As Decimal
+        ' Setting control text below raises TextChanged; while tut_01 is 2 a nested call
+        ' returns at once instead of recalculating again. Outside a run (tut_on), as after
+        ' Refdata set tut_01 to 2, the call only clears it. Finally always sets it back to 1,
+        ' even after an error.
+        If tut_01 = 2 Then
+            If Not tut_on Then tut_01 = 1
+            Exit Sub
+        End If
         Try
-            ' Blocks re-entry while the fields below are rewritten, and Finally always sets it
-            ' back to 1, even after an error.
-            If tut_01 = 2 Then Exit Sub
             tut_01 = 2
+            tut_on = True
             If RadioButton1.Checked = True Then
                 per = Val(TextBox40.Text) + Val(TextBox6.Text)
             ElseIf RadioButton3.Checked = True Then
                 per = Val(TextBox40.Text) + Val(TextBox6.Text)
             ElseIf RadioButton4.Checked = True Then
                 If Val(TextBox18.Text) > 0 Then
-                    ' Label26 still holds the net from the previous run here, because it is
-                    ' recalculated only further down.
-                    per = Val(Label26.Text) - (Val(Label26.Text) / Val(TextBox18.Text)) + Val(TextBox40.Text) + Val(TextBox6.Text)
+                    ' The net is worked out here the same way Label26 is set further down.
+                    Dim net As Double = CDbl((Val(Label22.Text) - Val(TextBox40.Text)).ToString(countn))
+                    per = net - (net / Val(TextBox18.Text)) + Val(TextBox40.Text) + Val(TextBox6.Text)
                 Else
                     ' A zero or negative divisor is reset to "0" and the division is skipped.
                     TextBox18.Text = "0"
@@ -123,6 +130,7 @@ Partial Public Class form253
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2549")
         Finally
             tut_01 = 1
+            tut_on = False
         End Try
     End Sub
 End Class
