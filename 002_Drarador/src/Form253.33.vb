@@ -162,11 +162,11 @@ Partial Public Class form253
                     invoice_id1 = now_number_bill
                     If Module1.bas649 = "" Then
                         ' Each row of bill2 is one line item of the invoice. The header fields are
-                        ' read from the last returned row. The bas649 "1" text has no ORDER BY, so
-                        ' the line order there is whatever the server returns.
+                        ' read from the last returned row. Both query texts return the lines in
+                        ' serial order.
                         strsql15 = "select * from bill2 where bill31='' and bnumber = @bnumber order by serial"
                     ElseIf Module1.bas649 = "1" Then
-                        strsql15 = "select * from bill2 where bill31='' and bnumber = @bnumber and bill40=@bill40 "
+                        strsql15 = "select * from bill2 where bill31='' and bnumber = @bnumber and bill40=@bill40 order by serial"
                     End If
                     data_adapter15 = New SqlClient.SqlDataAdapter(strsql15, Module1.CSUD)
                     data_adapter15.SelectCommand.Parameters.AddWithValue("@bnumber", If(dd, ""))
@@ -196,6 +196,8 @@ Partial Public Class form253
                         TextBox43.Text = ""
                         TextBox44.Text = ""
                         Label111.Text = ""
+                        Label72.Text = ""
+                        Label69.Text = ""
 
                         TextBox3.Text = ""
                         TextBox15.Text = ""
@@ -478,7 +480,7 @@ Partial Public Class form253
                             tbl_name = Module1.Modify_table(tbl_name)
                             tbl_name = Module1.Modify_table(tbl_name)
                             Try
-                                strSQL47 = "select * top 1 * from " & tbl_name & " "
+                                strSQL47 = "select top 1 * from " & tbl_name & " "
                                 data_adapter47 = New SqlClient.SqlDataAdapter(strSQL47, Module1.CSUD)
                                 data_set47 = New DataSet
                                 data_adapter47.Fill(data_set47)
@@ -832,9 +834,9 @@ Partial Public Class form253
                             End If
                             DataGridView1.Rows(i).Cells("Column67").Value = data_row15.Item("bill141")
                         Next
+                        Label72.Text = data_row15.Item("bill142")
+                        Label69.Text = data_row15.Item("bill143")
                     End If
-                    Label72.Text = data_row15.Item("bill142")
-                    Label69.Text = data_row15.Item("bill143")
 
                     ' Pending cell edits are committed before totals are computed.
                     DataGridView1.EndEdit()
