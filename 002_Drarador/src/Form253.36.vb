@@ -1,9 +1,14 @@
 Partial Public Class form253
     Inherits System.Windows.Forms.Form
 
+    Private reprice_busy As Boolean
+
     'كود تعديل الاسعار
     Private Sub DataGridView1_CellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
 
+        If reprice_busy Then
+            Exit Sub
+        End If
         Try
             If dg_doo = 2 Then
                 Exit Sub
@@ -31,10 +36,11 @@ Partial Public Class form253
             ' its default of 0 and a missing current cell gives 4, so neither case recalculates.
             If coo1 = "14" Or coo1 = "15" Then
                 Dim aa36 As String
-                ' Every cell write below raises CellValueChanged again, and the flag makes those
-                ' nested calls exit at once. The Finally block resets it to 1 even on that early
-                ' exit, so callers that write several cells must set it to 2 before each write.
+                ' Every cell write below raises CellValueChanged again, and reprice_busy makes
+                ' those nested calls exit before the Try, so they leave dg_doo at 2. The Finally
+                ' block of this call resets both.
                 dg_doo = 2
+                reprice_busy = True
                 aa36 = DataGridView1.Rows(ron).Cells("Column1").Value
 
                 Dim ay36 As String
@@ -113,6 +119,7 @@ Partial Public Class form253
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4617")
         Finally
             dg_doo = 1
+            reprice_busy = False
 
         End Try
 
@@ -167,6 +174,7 @@ Partial Public Class form253
                     ' points stay on the invoice.
                     Label78.Text = ""
                     Label82.Text = "0"
+                    TextBox18.Text = "0"
                     per_point1 = CDec("0")
 
                     Exit Sub
@@ -490,6 +498,7 @@ Partial Public Class form253
                         MsgBox("الرجاء تعيين حساب مدين مصروف العمولة للمندوب في دليل الموظفين", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
 
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc1 = data_row11("taa84")
                     End If
@@ -497,6 +506,7 @@ Partial Public Class form253
                         MsgBox("الرجاء تعيين حساب دائن مستحق العمولة للمندوب في دليل الموظفين", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
 
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc2 = data_row11("taa85")
                     End If
