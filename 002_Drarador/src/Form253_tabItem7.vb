@@ -29,12 +29,13 @@ Partial Public Class form253
 
 
             ' Any stored value other than 1, 2 or 3 is overwritten with "1" for later openings. On
-            ' this run none of the three radio buttons is set by this block.
+            ' this run the same "1" is used, so RadioButton6 is checked.
             serch_name1 = GetSetting("Drarador", "ranom", "flat55", "")
             If serch_name1 = "1" Or serch_name1 = "2" Or serch_name1 = "3" Then
             Else
                 SaveSetting("Drarador", "ranom", "flat55", "1")
                 serch1 = "1"
+                serch_name1 = "1"
             End If
 
             If serch_name1 = "1" Then
