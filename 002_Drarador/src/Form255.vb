@@ -374,12 +374,15 @@ Public Class Form255
                 pd_PrintDialog.AllowPrintToFile = False
                 pd_PrintDialog.PrinterSettings.Copies = DomainUpDown1.Value
                 PrintDoc.PrinterSettings.PrinterName = TextBox8.Text.Trim
+                PrintDoc.PrinterSettings.Copies = DomainUpDown1.Value
+                RemoveHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
                 AddHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
                 PrintDoc.Print()
             Else
                 PrintDoc.PrinterSettings.PrinterName = pd_PrintDialog.PrinterSettings.PrinterName
                 ' The copies set above reach the job through this assignment.
                 PrintDoc.PrinterSettings = pd_PrintDialog.PrinterSettings
+                RemoveHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
                 AddHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
                 PrintDoc.Print()
             End If
@@ -415,8 +418,11 @@ Public Class Form255
             Dim nww90 As Decimal = Val(TextBox13.Text.Trim())
             Dim nww91 As Decimal = Val(TextBox12.Text.Trim())
             ' Position comes from TextBox13 and TextBox12, and size from TextBox5 and TextBox6.
-            ev.Graphics.DrawImage(PictureBox1.BackgroundImage, nww90, nww91, nww10, nww01)
+            If PictureBox1.BackgroundImage IsNot Nothing Then ev.Graphics.DrawImage(PictureBox1.BackgroundImage, nww90, nww91, nww10, nww01)
             ev.Graphics.DrawString(s111, drawFont, drawBrush, rectF1, stringFormat)
+            drawFont.Dispose()
+            drawBrush.Dispose()
+            stringFormat.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2135")
@@ -441,6 +447,7 @@ Public Class Form255
 
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
         Try
+            Dim oldImage As Image = PictureBox1.BackgroundImage
             If TextBox2.Text.Trim <> "" Then
                 ' TextBox6 feeds both this preview height and the printed image height, which is
                 ' why its TextChanged handler redraws the preview.
@@ -448,7 +455,9 @@ Public Class Form255
             Else
                 PictureBox1.ImageLocation = ""
                 PictureBox1.Image = Nothing
+                PictureBox1.BackgroundImage = Nothing
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5532")
