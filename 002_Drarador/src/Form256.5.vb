@@ -88,6 +88,8 @@ Partial Public Class Form256
                     k1 = CDec("1.0" & r3)
                 ElseIf r.Length = 2 Then
                     k1 = CDec("1." & r3)
+                Else
+                    k1 = 1 + r3 / 100
                 End If
                 Dim r5 As Decimal = r4 / k1 ''ราคา /หน่วย
                 r5 = CDbl(Format(r5, countn))
@@ -109,6 +111,8 @@ Partial Public Class Form256
                     k1 = CDec("1.0" & r3)
                 ElseIf r.Length = 2 Then
                     k1 = CDec("1." & r3)
+                Else
+                    k1 = 1 + r3 / 100
                 End If
                 Dim r5 As Decimal = r9 / k1 ''ราคา /หน่วย
                 r5 = CDbl(Format(r5, countn))
@@ -189,7 +193,7 @@ Partial Public Class Form256
                 With DataGridView1
                     Dim dataline1 As String = .Rows(I).Cells(0).Value
                     Dim dataline2 As String = .Rows(I).Cells(1).Value
-                    If dataline1.Trim <> "" Or dataline2.Trim <> "" Then
+                    If Trim(dataline1) <> "" Or Trim(dataline2) <> "" Then
                         cr12 = cr12 + 1
                         cr11 = I
                     End If
