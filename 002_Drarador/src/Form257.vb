@@ -221,14 +221,15 @@ Public kindd1 As String
             End If
 
             If RadioButton1.Checked = True Then
-                ' This query and the four that follow take no date parameters, so they match
-                ' across all dates.
-                strSQL3 = "select * from bond2 where bon12 = @md1 order by dedate"
+                ' This query and the ones that follow also take the date range.
+                strSQL3 = "select * from bond2 where bon12 = @md1 and dedate >= @mfrom And dedate <= @mto order by dedate"
             ElseIf RadioButton2.Checked = True Then
-                strSQL3 = "select * from bond2 where bon12 like '%' + @md1 + '%' order by dedate"
+                strSQL3 = "select * from bond2 where bon12 like '%' + @md1 + '%' and dedate >= @mfrom And dedate <= @mto order by dedate"
             End If
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@md1", md1)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mfrom", mfrom)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mto", mto)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -252,12 +253,14 @@ Public kindd1 As String
             End If
 
             If RadioButton1.Checked = True Then
-                strSQL3 = "select * from bond3 where bon12 = @md1 order by dedate"
+                strSQL3 = "select * from bond3 where bon12 = @md1 and dedate >= @mfrom And dedate <= @mto order by dedate"
             ElseIf RadioButton2.Checked = True Then
-                strSQL3 = "select * from bond3 where bon12 like '%' + @md1 + '%' order by dedate"
+                strSQL3 = "select * from bond3 where bon12 like '%' + @md1 + '%' and dedate >= @mfrom And dedate <= @mto order by dedate"
             End If
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@md1", md1)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mfrom", mfrom)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mto", mto)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -282,12 +285,14 @@ Public kindd1 As String
 
             'فاتورة مشتريات
             If RadioButton1.Checked = True Then
-                strSQL3 = "select * from bill where scubnum = @md1 order by bdate"
+                strSQL3 = "select * from bill where scubnum = @md1 and bdate >= @mfrom And bdate <= @mto order by bdate"
             ElseIf RadioButton2.Checked = True Then
-                strSQL3 = "select * from bill where scubnum like '%' + @md1 + '%' order by bdate"
+                strSQL3 = "select * from bill where scubnum like '%' + @md1 + '%' and bdate >= @mfrom And bdate <= @mto order by bdate"
             End If
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@md1", md1)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mfrom", mfrom)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mto", mto)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -311,12 +316,14 @@ Public kindd1 As String
             End If
 
             If RadioButton1.Checked = True Then
-                strSQL3 = "select * from bill4 where scubnum = @md1 order by bdate"
+                strSQL3 = "select * from bill4 where scubnum = @md1 and bdate >= @mfrom And bdate <= @mto order by bdate"
             ElseIf RadioButton2.Checked = True Then
-                strSQL3 = "select * from bill4 where scubnum like '%' + @md1 + '%' order by bdate"
+                strSQL3 = "select * from bill4 where scubnum like '%' + @md1 + '%' and bdate >= @mfrom And bdate <= @mto order by bdate"
             End If
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@md1", md1)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mfrom", mfrom)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mto", mto)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -341,12 +348,14 @@ Public kindd1 As String
 
             'فاتورة مبيعات
             If RadioButton1.Checked = True Then
-                strSQL3 = "select * from bill2 where scubnum = @md1 order by bdate"
+                strSQL3 = "select * from bill2 where scubnum = @md1 and bdate >= @mfrom And bdate <= @mto order by bdate"
             ElseIf RadioButton2.Checked = True Then
-                strSQL3 = "select * from bill2 where scubnum like '%' + @md1 + '%' order by bdate"
+                strSQL3 = "select * from bill2 where scubnum like '%' + @md1 + '%' and bdate >= @mfrom And bdate <= @mto order by bdate"
             End If
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@md1", md1)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mfrom", mfrom)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mto", mto)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -370,12 +379,14 @@ Public kindd1 As String
             End If
 
             If RadioButton1.Checked = True Then
-                strSQL3 = "select * from bill3 where scubnum = @md1 order by bdate"
+                strSQL3 = "select * from bill3 where scubnum = @md1 and bdate >= @mfrom And bdate <= @mto order by bdate"
             ElseIf RadioButton2.Checked = True Then
-                strSQL3 = "select * from bill3 where scubnum like '%' + @md1 + '%' order by bdate"
+                strSQL3 = "select * from bill3 where scubnum like '%' + @md1 + '%' and bdate >= @mfrom And bdate <= @mto order by bdate"
             End If
             data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@md1", md1)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mfrom", mfrom)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@mto", mto)
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -390,9 +401,9 @@ Public kindd1 As String
                     mAutoIncrement = mAutoIncrement + 1
                     DataGridView1.Rows(mAutoIncrement).Cells("Column1").Value = data_row3("bdate")
                     DataGridView1.Rows(mAutoIncrement).Cells("Column2").Value = data_row3("bill40")
-                    ' Rows from bill3 get the same label as bill2, so double-click handles them
-                    ' identically.
-                    DataGridView1.Rows(mAutoIncrement).Cells("Column3").Value = "فاتورة مبيعات"
+                    ' Rows from bill3 get the sales-return label, so double-click opens them as
+                    ' returns.
+                    DataGridView1.Rows(mAutoIncrement).Cells("Column3").Value = "فاتورة مرتجع مبيعات"
                     DataGridView1.Rows(mAutoIncrement).Cells("Column4").Value = data_row3("bnumber")
                     DataGridView1.Rows(mAutoIncrement).Cells("Column5").Value = data_row3("scubnum")
                     DataGridView1.Rows(mAutoIncrement).Cells("Column6").Value = data_row3("declaration")
@@ -470,8 +481,8 @@ Public kindd1 As String
     Private Sub DataGridView1_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseUp
         If DataGridView1.Rows.Count >= -1 Then
             Try
-                ' With no current cell this throws, and the empty Catch leaves mhm, mhm1 and
-                ' Invoice_Branch at their previous values.
+                ' With no current cell this throws, and the Catch clears mhm so double-click
+                ' opens nothing.
                 Dim AzColumn As Integer = DataGridView1.CurrentCell.ColumnIndex
                 Dim CurrentRowIndex As Integer = DataGridView1.CurrentRow.Index.ToString
                 mhm = DataGridView1.Rows(CurrentRowIndex).Cells("Column3").Value
@@ -482,6 +493,7 @@ Public kindd1 As String
                 ' branch below takes the Form103 path.
                 kindd1 = "0"
             Catch ex As Exception
+                mhm = ""
             End Try
         End If
     End Sub
