@@ -108,9 +108,9 @@ Public Class Form259
             ' Only these five filter combinations are handled. A cost center together with a
             ' branch or a user matches no branch, so the grid is left empty.
             If ComboBox3.Text = "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim = "" Then
-                ' In SQL, bon26 <> '' excludes both empty and NULL notes. This branch has no order
-                ' by, so rows come in server order.
-                strSQL5 = "select * from bond1 where bon26 <>'' and dedate >= @from And dedate <= @to"
+                ' In SQL, bon26 <> '' excludes both empty and NULL notes. Rows come in date order
+                ' like the other branches.
+                strSQL5 = "select * from bond1 where bon26 <>'' and dedate >= @from And dedate <= @to order by dedate"
                 data_adapter5 = New SqlDataAdapter(strSQL5, CSUD)
                 add_search_parameters(data_adapter5)
                 data_set5 = New DataSet
@@ -440,39 +440,39 @@ Public Class Form259
                 If RadioButton2.Checked = True Then
                     If ComboBox3.Text = "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim = "" Then
                         ' A % or _ in the note text acts as a wildcard here.
-                        strSQL5 = "select * from bond1 where bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text = "عرض الكل" And ComboBox7.Text <> "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bname = @user and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bname = @user and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text = "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox7.Text <> "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text = "عرض الكل" And ComboBox7.Text <> "عرض الكل" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bname = @user and bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bname = @user and bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "" And ComboBox7.Text <> "" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon1 = @center and bon26 like '%' + @note + '%' and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     End If
                 ElseIf RadioButton1.Checked = True Then
                     If ComboBox3.Text = "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text = "عرض الكل" And ComboBox7.Text <> "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bname = @user and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bname = @user and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text = "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox7.Text <> "عرض الكل" And TextBox1.Text.Trim = "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "عرض الكل" And ComboBox7.Text = "عرض الكل" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text = "عرض الكل" And ComboBox7.Text <> "" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bname = @user and bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bname = @user and bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     ElseIf ComboBox3.Text <> "" And ComboBox7.Text <> "" And TextBox1.Text.Trim <> "" Then
-                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate"
+                        strSQL5 = "select * from bond1 where bon13 = @branch and bname = @user and bon1 = @center and bon26 = @note and dedate >= @from And dedate <= @to order by dedate, bnumber"
                     End If
                 End If
                 ' Every named parameter is supplied whatever the query. Parameters the chosen text
@@ -485,7 +485,7 @@ Public Class Form259
                 If kk5 >= 0 Then
                     ' One grid row per voucher number. Only adjacent rows with the same bnumber
                     ' collapse. Rows 12, 12, 13, 12 give grid rows 12, 13, 12. The query orders by
-                    ' dedate alone, so a voucher shows once only while its rows come out together.
+                    ' dedate then bnumber, so each voucher's rows come out together.
                     For x5 = 0 To kk5
                         data_row5 = data_set5.Tables(0).Rows(x5)
                         If x5 = 0 Then
