@@ -24,31 +24,30 @@ Public Class Form261
             kk10 = data_set10.Tables(0).Rows.Count() - 1
             If kk10 >= 0 Then
                 data_row10 = data_set10.Tables(0).Rows(kk10)
-                ' A null column cannot be converted to text, so it throws and the later boxes stay
-                ' unfilled.
-                Me.TextBox1.Text = data_row10("taa22")
-                Me.TextBox2.Text = data_row10("taa05")
-                Me.TextBox3.Text = data_row10("taa07")
-                Me.TextBox4.Text = data_row10("taa02")
-                Me.TextBox5.Text = data_row10("taa16")
-                Me.TextBox6.Text = data_row10("taa07")
-                Me.TextBox7.Text = data_row10("taa09")
-                Me.TextBox8.Text = data_row10("taa14")
-                Me.TextBox9.Text = data_row10("taa27")
-                Me.TextBox10.Text = data_row10("taa23")
-                Me.TextBox11.Text = data_row10("taa03")
-                Me.TextBox12.Text = data_row10("taa04")
-                Me.TextBox13.Text = data_row10("taa05")
-                Me.TextBox14.Text = data_row10("taa11")
-                Me.TextBox15.Text = data_row10("taa25")
-                Me.TextBox16.Text = data_row10("taa10")
-                Me.TextBox17.Text = data_row10("taa13")
-                Me.TextBox18.Text = data_row10("taa17")
-                Me.TextBox19.Text = data_row10("taa30")
-                Me.TextBox20.Text = data_row10("taa31")
-                Me.TextBox21.Text = data_row10("taa21")
-                Me.TextBox22.Text = data_row10("taa18")
-                Me.TextBox23.Text = data_row10("taa19")
+                ' A null column is shown as an empty box.
+                Me.TextBox1.Text = data_row10("taa22").ToString
+                Me.TextBox2.Text = data_row10("taa05").ToString
+                Me.TextBox3.Text = data_row10("taa07").ToString
+                Me.TextBox4.Text = data_row10("taa02").ToString
+                Me.TextBox5.Text = data_row10("taa16").ToString
+                Me.TextBox6.Text = data_row10("taa07").ToString
+                Me.TextBox7.Text = data_row10("taa09").ToString
+                Me.TextBox8.Text = data_row10("taa14").ToString
+                Me.TextBox9.Text = data_row10("taa27").ToString
+                Me.TextBox10.Text = data_row10("taa23").ToString
+                Me.TextBox11.Text = data_row10("taa03").ToString
+                Me.TextBox12.Text = data_row10("taa04").ToString
+                Me.TextBox13.Text = data_row10("taa05").ToString
+                Me.TextBox14.Text = data_row10("taa11").ToString
+                Me.TextBox15.Text = data_row10("taa25").ToString
+                Me.TextBox16.Text = data_row10("taa10").ToString
+                Me.TextBox17.Text = data_row10("taa13").ToString
+                Me.TextBox18.Text = data_row10("taa17").ToString
+                Me.TextBox19.Text = data_row10("taa30").ToString
+                Me.TextBox20.Text = data_row10("taa31").ToString
+                Me.TextBox21.Text = data_row10("taa21").ToString
+                Me.TextBox22.Text = data_row10("taa18").ToString
+                Me.TextBox23.Text = data_row10("taa19").ToString
             End If
             ' Cleared only after a successful load; after an error the serial stays set.
             ff261_lode = ""
