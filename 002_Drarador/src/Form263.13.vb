@@ -289,12 +289,12 @@ Partial Public Class Form263
         Try
             cr11 = -1
             cr12 = "0"
-            ' The scan ends at the first exception, either a row index past the grid or a cell
-            ' whose value is Nothing, which the empty Catch absorbs. cr12 counts rows with text in
-            ' the first or second cell, and cr11 is the last such index, or -1 when there is none.
+            ' The scan ends at the first exception, a row index past the grid, which the empty
+            ' Catch absorbs. A cell whose value is Nothing reads as "". cr12 counts rows with text
+            ' in the first or second cell, and cr11 is the last such index, or -1 when there is none.
             For i1 As Integer = "0" To 1000
-                Dim ty1 As String = DataGridView1.Rows(i1).Cells(0).Value
-                Dim ty2 As String = DataGridView1.Rows(i1).Cells(1).Value
+                Dim ty1 As String = Convert.ToString(DataGridView1.Rows(i1).Cells(0).Value)
+                Dim ty2 As String = Convert.ToString(DataGridView1.Rows(i1).Cells(1).Value)
                 If ty1.Trim <> "" Or ty2.Trim <> "" Then
                     cr12 = cr12 + 1
                     cr11 = i1
