@@ -464,8 +464,8 @@ Partial Public Class Form231
         CheckBox3.Checked = False
         DataGridView2.Enabled = True
         lap1 = 0
-        ' The value in column 0 of the current row is looked up as an item name in treetable1.
-        f_name = DataGridView2(0, mow_data1_row).Value
+        ' The value in column 1 of the current row is looked up as an item name in treetable1.
+        f_name = DataGridView2(1, mow_data1_row).Value
         strSQL11 = "select * from treetable1 where mchek = 1 and mname = @mname "
         data_adapter11 = New SqlDataAdapter(strSQL11, CSUD)
         data_adapter11.SelectCommand.Parameters.AddWithValue("@mname", If(f_name, ""))
