@@ -41,6 +41,7 @@ Public Class Form232
     Private kk2 As Integer
     Private kk1 As Integer
     Private item As ListViewItem
+    Private reportRunning As Boolean
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
     End Sub
@@ -95,6 +96,8 @@ Public Class Form232
     ''' chosen dates.
     ''' </summary>
     Private Sub Process1_Exited(sender As Object, e As EventArgs) Handles Process1.Exited
+        If reportRunning Then Exit Sub
+        reportRunning = True
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim List1 As New ListBox
@@ -164,14 +167,14 @@ Public Class Form232
                             data_row5 = data_set5.Tables(0).Rows(iiii2)
                             res1 = data_row5("lsel")
                             ' The average is only computed on the last row, and only when there
-                            ' are at least two rows; a single row leaves avg2 and avg3 at 0.
+                            ' are at least two rows; a single row gives its price to avg2 and avg3.
                             ' Example: lsel 10, 12, 14 gives avg1 = 36, cou = 3, avg2 = 12 and
                             ' avg3 = 14.
                             If iiii2 = 0 Then
                                 List1.Items.Add(res1)
                                 If iiii2 = kk5 Then
-                                    avg2 = 0
-                                    avg3 = 0
+                                    avg2 = res1
+                                    avg3 = res1
                                 End If
                             ElseIf iiii2 = kk5 Then
                                 res1 = data_row5("lsel")
@@ -216,12 +219,12 @@ Public Class Form232
                             data_row5 = data_set5.Tables(0).Rows(iiii2)
                             res2 = data_row5("lsel")
                             ' Same pattern as the opening-balance loop: res3 is the average and
-                            ' avg4 the last price, both 0 for a single row.
+                            ' avg4 the last price, both that row's price for a single row.
                             If iiii2 = 0 Then
                                 List1.Items.Add(res2)
                                 If iiii2 = kk5 Then
-                                    avg4 = 0
-                                    res3 = 0
+                                    avg4 = res2
+                                    res3 = res2
                                 End If
                             ElseIf iiii2 = kk5 Then
                                 res2 = data_row5("lsel")
@@ -257,7 +260,8 @@ Public Class Form232
                     Sppr(iiii, kk3)
                     ProgressBar1.Value = ppr
                     ' DoEvents repaints the progress bar, but it also processes clicks, so other
-                    ' handlers of this form can run before the loop finishes.
+                    ' handlers of this form can run before the loop finishes. A run clicked meanwhile
+                    ' is ignored (reportRunning).
                     Application.DoEvents()
                 Next
             End If
@@ -270,6 +274,7 @@ Public Class Form232
             Me.Cursor = Cursors.Default
             ' This runs on error too, so the cursor and the progress bar are always reset.
             ProgressBar1.Value = 0
+            reportRunning = False
         End Try
     End Sub
     ''' <summary>
