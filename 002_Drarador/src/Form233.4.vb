@@ -391,6 +391,7 @@ Partial Public Class Form233
                 Dim f3 As New Form115
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    f3.Dispose()
                     Exit Sub
                 End If
                 f3.Show()
