@@ -213,7 +213,7 @@ Partial Public Class Form241
                         ' Rows are written by index 0..kk15, which assumes the cleared grid holds
                         ' at least 400 rows. Beyond that, kk15 - 400 + 1 rows are added; for
                         ' example, 406 item lines (kk15 = 405) add 6 rows.
-                        If kk15 > 400 Then
+                        If kk15 >= 400 Then
                             DataGridView1.Rows.Add(kk15 - 400 + 1)
                         End If
                         For i15 = 0 To kk15
