@@ -198,7 +198,7 @@ Partial Public Class Form241
                     ElseIf DataGridView1.Rows(py).Cells("Column4").Value = unite2 Then
                         totalq = (Val(DataGridView1.Rows(py).Cells("Column3").Value) + Val(DataGridView1.Rows(py).Cells("Column14").Value)) * sub1
                         If total4 > 0 Then
-                            avg_cost = ((totalq * DataGridView1.Rows(py).Cells("Column7").Value) + (total4 * med)) / (total4 + totalq)
+                            avg_cost = ((totalq * (DataGridView1.Rows(py).Cells("Column7").Value / sub1)) + (total4 * med)) / (total4 + totalq)
                         Else
                             avg_cost = DataGridView1.Rows(py).Cells("Column7").Value
                         End If
@@ -210,7 +210,7 @@ Partial Public Class Form241
                     ElseIf DataGridView1.Rows(py).Cells("Column4").Value = unite3 Then
                         totalq = (Val(DataGridView1.Rows(py).Cells("Column3").Value) + Val(DataGridView1.Rows(py).Cells("Column14").Value)) * sub2
                         If total4 > 0 Then
-                            avg_cost = ((totalq * DataGridView1.Rows(py).Cells("Column7").Value) + (total4 * med)) / (total4 + totalq)
+                            avg_cost = ((totalq * (DataGridView1.Rows(py).Cells("Column7").Value / sub2)) + (total4 * med)) / (total4 + totalq)
                         Else
                             avg_cost = DataGridView1.Rows(py).Cells("Column7").Value
                         End If
@@ -335,7 +335,7 @@ Partial Public Class Form241
                 Call Insert_record1(name1, prof1, 0, TextBox2.Text, decl, datese, new_number, namef, TextBox7.Text.Trim(), 0, orderz, 0, "", 0, c_mklfa, TextBox17.Text.Trim(), 0, ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, "", "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                 Call Insert_record1(name1, 0, prof1, TextBox2.Text, "سداد قيمة فاتورة نقدية المستند", datese, new_number, namef, TextBox7.Text.Trim(), 0, orderz, 0, "", 0, d_mklfa, TextBox17.Text.Trim(), 0, ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, "", "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                 Call Insert_record9("daily", 0, prof1, mtpx, "سداد قيمة فاتورة نقدية المستند", datese, namef & " " & new_number, namef, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim(), 0, TextBox17.Text.Trim(), ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, new_number, "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
-                Call Insert_record1(box1, 0, prof1, TextBox2.Text, decl, datese, new_number, namef, TextBox7.Text.Trim(), 0, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim(), ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, "", "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
+                Call Insert_record1(box1, prof1, 0, TextBox2.Text, decl, datese, new_number, namef, TextBox7.Text.Trim(), 0, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim(), ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, "", "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
                 Call Insert_record9("daily", prof1, 0, ComboBox4.Text, "سداد قيمة فاتورة نقدية المستند", datese, namef & " " & new_number, namef, ToolStripLabel3.Text, DomainUpDown1.Text, 0, orderz, 0, 0, 0, ComboBox19.Text.Trim(), 0, TextBox17.Text.Trim(), ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, new_number, "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
             ElseIf namef = "مرتجع شراء نقدي" And TextBox2.Text.Trim() = "" Then
                 Call Insert_record1(box1, prof1, 0, TextBox2.Text, decl, datese, new_number, namef, TextBox7.Text.Trim(), 0, old_orderz, 0, "", 0, c_mklfa, 0, TextBox17.Text.Trim(), ComboBox3.Text, TextBox1.Text.Trim(), "", code_m, "", "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "")
