@@ -337,7 +337,7 @@ Partial Public Class Form241
                     ElseIf Me.DataGridView1.Rows(i).Cells("Column4").Value = unite1 Then
                         cou2 = (Val(Me.DataGridView1.Rows(i).Cells("Column3").Value) + Val(Me.DataGridView1.Rows(i).Cells("Column14").Value)) * tres
                         If total4 > 0 Then
-                            persent = ((cou2 * Me.DataGridView1.Rows(i).Cells("Column7").Value) + (total4 * moos)) / (total4 + cou2)
+                            persent = ((cou2 * (Me.DataGridView1.Rows(i).Cells("Column7").Value / tres)) + (total4 * moos)) / (total4 + cou2)
                         Else
                             persent = Me.DataGridView1.Rows(i).Cells("Column7").Value
                         End If
@@ -349,7 +349,7 @@ Partial Public Class Form241
                     ElseIf Me.DataGridView1.Rows(i).Cells("Column4").Value = unite3 Then
                         cou2 = (Val(Me.DataGridView1.Rows(i).Cells("Column3").Value) + Val(Me.DataGridView1.Rows(i).Cells("Column14").Value)) * sari
                         If total4 > 0 Then
-                            persent = ((cou2 * Me.DataGridView1.Rows(i).Cells("Column7").Value) + (total4 * moos)) / (total4 + cou2)
+                            persent = ((cou2 * (Me.DataGridView1.Rows(i).Cells("Column7").Value / sari)) + (total4 * moos)) / (total4 + cou2)
                         Else
                             persent = Me.DataGridView1.Rows(i).Cells("Column7").Value
                         End If
