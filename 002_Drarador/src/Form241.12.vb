@@ -291,7 +291,6 @@ Partial Public Class Form241
                                 ' decimals that format allows. With a format such as "0.00",
                                 ' 62.456 becomes 62.46.
                                 pg = CDbl(pg.ToString(countn))
-                                DataGridView1.Rows(ron).Cells("Column10").Value = pg
 
                                 ' A Column8 above 0 gives Column7 a marked-up value; otherwise
                                 ' Column7 gets pg unchanged.
@@ -318,12 +317,14 @@ Partial Public Class Form241
                                 Else
                                     DataGridView1.Rows(ron).Cells("Column7").Value = pg
                                 End If
+                                DataGridView1.Rows(ron).Cells("Column10").Value = pg
 
                             End If
                         End If
 
                     Catch ex As Exception
-
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5259")
+                        Exit Sub
                     Finally
                         basee = 0
                     End Try
