@@ -394,6 +394,7 @@ Partial Public Class Form241
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim oldImg As Image = Me.PictureBox1.Image
             ' Only exactly one match uses the stored bytes. No match or duplicates both fall back
             ' to the default file.
             If kk = 0 Then
@@ -405,6 +406,7 @@ Partial Public Class Form241
             Else
                 Me.PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
             Dim ms As New System.IO.MemoryStream()
             ' The image is written back in the format it was loaded in, before it goes into the
