@@ -194,10 +194,12 @@ Partial Public Class Form241
                 TextBox2.Text = data_row15.Item("acount")
                 TextBox7.Text = data_row15.Item("scubnum")
                 TextBox4.Text = data_row15.Item("bill19")
+                ' The grid is cleared first, so no line of an earlier invoice stays.
+                Cler_datagrid()
                 ' Rows are added only past index 400, so this relies on the grid already holding
                 ' at least 400 rows. For example, 450 lines give kk15 = 449, and 50 rows are added
                 ' to make 450.
-                If kk15 > 400 Then
+                If kk15 >= 400 Then
                     DataGridView1.Rows.Add(kk15 - 400 + 1)
                 End If
                 For i = 0 To kk15
@@ -254,8 +256,7 @@ Partial Public Class Form241
                     DataGridView1.Rows(i).Cells("Column22").Value = data_row15.Item("bill98")
                     DataGridView1.Rows(i).Cells("Column23").Value = data_row15.Item("bill99")
                     DataGridView1.Rows(i).Cells("Column24").Value = data_row15.Item("bill100")
-                    ' A null or blank v_end is skipped, so the cell keeps whatever value it
-                    ' already had.
+                    ' A null or blank v_end is skipped, so the cell stays empty.
                     If data_row15.Item("v_end").ToString.Trim <> "" Then
                         DataGridView1.Rows(i).Cells("Column28").Value = data_row15.Item("v_end")
                     End If
