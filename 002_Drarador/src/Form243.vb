@@ -542,7 +542,7 @@ Public Class Form243
             r_print_photo(sto)
             If RadioButton1.Checked = True Then
                 lode_rep = "Report210.rdlc"
-            ElseIf RadioButton1.Checked = True Then
+            ElseIf RadioButton2.Checked = True Then
                 lode_rep = "Report210.rdlc"
             End If
             Dim frm As New Form76
@@ -566,6 +566,7 @@ Public Class Form243
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim kk4 = data_set4.Tables(0).Rows.Count - 1
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             ' The stored photo is used only when exactly one row matches. No match or several fall
             ' back to the file.
             If kk4 = 0 Then
