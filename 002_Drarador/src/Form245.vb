@@ -53,8 +53,10 @@ Public Class Form245
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 picok = OpenFileDialog1.FileName
                 pth3 = OpenFileDialog1.FileName
-                ' Image.FromFile keeps the file open for as long as the image is alive.
-                PictureBox3.Image = Image.FromFile(OpenFileDialog1.FileName)
+                ' The file is read into memory, so it is not kept open.
+                Dim oldImage3 As Image = PictureBox3.Image
+                Dim oldImage1 As Image = PictureBox1.Image
+                PictureBox3.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
                 Dim size2 As New Size(72, 72)
                 ' This stretches the picture to exactly 72×72 whatever its aspect ratio. The
                 ' hidden PictureBox1 holds this copy, and it is what gets saved.
@@ -62,6 +64,8 @@ Public Class Form245
                 PictureBox1.Width = resizedimage.Width
                 PictureBox1.Height = resizedimage.Height
                 PictureBox1.Image = resizedimage
+                If oldImage3 IsNot Nothing Then oldImage3.Dispose()
+                If oldImage1 IsNot Nothing AndAlso oldImage1 IsNot oldImage3 Then oldImage1.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5343")
@@ -112,8 +116,9 @@ Public Class Form245
     End Sub
     Private Sub ButtonX2_Click(sender As Object, e As EventArgs) Handles ButtonX2.Click
         Dim pth5 As String
-        ' An empty key means no group or item has been clicked since the last save.
-        If lod_items = "" Then
+        ' An empty key means no group or item has been clicked since the last save. A save also
+        ' needs a picture loaded.
+        If lod_items = "" OrElse PictureBox1.Image Is Nothing Then
             MsgBox("عذرا لم تقم بتحديد اي شيئ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             Exit Sub
         End If
@@ -128,9 +133,12 @@ Public Class Form245
             If kk1 >= 0 Then
                 If MessageBox.Show("هل تريد تعديل الصورة ", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) = DialogResult.OK Then
                     ' Replacing a picture deletes the old row first. Delet_record89 reports its
-                    ' own errors and returns, so the insert below still runs. If that insert then
-                    ' fails, the item is left with no picture.
+                    ' own errors and returns, so the rows are counted again and the save stops if
+                    ' any remain. If the insert below then fails, the item is left with no picture.
                     Delet_record89("drarador_ph02", "taa01", lod_items)
+                    data_set1 = New DataSet
+                    data_adapter1.Fill(data_set1)
+                    If data_set1.Tables(0).Rows.Count > 0 Then Exit Sub
                 Else
                     Exit Sub
                 End If
@@ -148,8 +156,7 @@ Public Class Form245
             Dim emp_oldh2 As String = ""
             Dim conSQL As SqlConnection = Nothing
             Dim strms As New MemoryStream
-            ' With no picture loaded the stream stays empty, and the insert below still runs with
-            ' no image bytes.
+            ' A picture is always loaded here, since the check at the top returns without one.
             If PictureBox1.Image IsNot Nothing Then
                 ' Saved as PNG, whatever format the file on disk was.
                 PictureBox1.Image.Save(strms, Imaging.ImageFormat.Png)
@@ -169,8 +176,11 @@ Public Class Form245
             oCmd.Parameters.AddWithValue("@taa05", emp_touur2)
             oCmd.Parameters.AddWithValue("@taa06", emp_oldh2)
             conSQL.Open()
-            oCmd.ExecuteNonQuery()
-            conSQL.Close()
+            Try
+                oCmd.ExecuteNonQuery()
+            Finally
+                conSQL.Close()
+            End Try
             PictureBox3.Image = Nothing
             PictureBox3.ImageLocation = ""
             PictureBox1.Image = Nothing
@@ -311,6 +321,13 @@ Public Class Form245
         Dim mnamea1 As String
         Try
             ' Item buttons for the previous group are removed on every group click.
+            For i As Integer = PanelEx2.Controls.Count - 1 To 0 Step -1
+                Dim oldCtl As Control = PanelEx2.Controls(i)
+                Dim oldBtn As Button = TryCast(oldCtl, Button)
+                Dim oldImg As Image = If(oldBtn IsNot Nothing, oldBtn.Image, Nothing)
+                oldCtl.Dispose()
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+            Next
             PanelEx2.Controls.Clear()
             pn1 = 1
             Try
@@ -350,6 +367,11 @@ Public Class Form245
                         Dim stream4 As New MemoryStream(data_2)
                         PictureBox3.Image = Image.FromStream(stream4)
                         PictureBox1.Image = Image.FromStream(stream4)
+                    Else
+                        PictureBox3.Image = Nothing
+                        PictureBox3.ImageLocation = ""
+                        PictureBox1.Image = Nothing
+                        PictureBox1.ImageLocation = ""
                     End If
                 Catch ex As Exception
                     MsgBox("هناك خطأ في الصورة", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
