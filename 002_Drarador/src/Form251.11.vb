@@ -130,7 +130,9 @@ Partial Public Class Form251
 
 
                 Label111.Text = data_row22("trea11")
+                ado = "1"
                 TextBox20.Text = data_row22("trea11")
+                ado = "0"
 
 
                 TextBox28.Text = data_row22("trea24")
@@ -328,7 +330,9 @@ Partial Public Class Form251
 
 
                 Label111.Text = data_row22("trea11")
+                ado = "1"
                 TextBox20.Text = data_row22("trea11")
+                ado = "0"
 
                 TextBox28.Text = data_row22("trea24")
 
