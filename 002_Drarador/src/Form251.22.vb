@@ -260,10 +260,10 @@ Partial Public Class Form251
                         pur2 = CDbl(data_row3("mmed"))
 
                     End If
-                    ' Here the cost is multiplied by TextBox1, the reverse of the division applied
-                    ' to the shown prices.
+                    ' Here the cost is divided by TextBox1, the same division applied to the shown
+                    ' prices.
                     If aml = "1" Then
-                        pur2 = pur2 * TextBox1.Text.Trim
+                        pur2 = pur2 / TextBox1.Text.Trim
                     End If
                     ' The cost is per first unit and is scaled to the sold unit. Example: cost 3
                     ' with sub1 = 12 gives 36 for the second unit. A unit matching none of the
