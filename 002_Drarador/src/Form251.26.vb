@@ -573,10 +573,10 @@ Partial Public Class Form251
                 TabItem2.Visible = True
                 TabControl1.SelectedTab = TabItem2
                 ' The card amount is prefilled only while Label91 reads 0. Items(1) is the second
-                ' entry, so with a single item this throws and the outer Catch shows A4494.
+                ' entry, so it is chosen only when at least two items exist.
                 If Val(Label91.Text) = "0" Then
                     TextBox22.Text = Val(TextBox17.Text)
-                    If ComboBox12.Items.Count > 0 Then
+                    If ComboBox12.Items.Count > 1 Then
                         ComboBox12.Text = ComboBox12.Items(1).ToString
                     End If
                     TextBox9.Select()
