@@ -40,9 +40,10 @@ Partial Public Class Form251
         Dim b2 As String
         Dim c2 As String
         Dim j2 As String
-        ' Any exception ends the method silently through the empty Catch at the end. This includes
+        ' Any exception ends the method silently through the Catch at the end. This includes
         ' a row index outside the grid, a database error or a failed conversion of a cell or
-        ' column value. The lists keep whatever was added before the failure.
+        ' column value. The lists keep whatever was added before the failure, and both guards are
+        ' cleared so that the next call loads the item again.
         Try
             ' tgbn holds the last row index handled, and -1 means none yet. Calling again with the
             ' same index exits here, except for index 0, which the > 0 test always passes on to
@@ -79,6 +80,25 @@ Partial Public Class Form251
             ' previous item's data on screen.
             ListView1.Items.Clear()
             ListView4.Items.Clear()
+            ' close_lan "1" and "3" give Arabic captions and "2" gives English. Any other
+            ' value leaves the caption variables at Nothing.
+            If close_lan = "1" Or close_lan = "3" Then
+                g2 = "مجموع الكمية"
+                h2 = "المستهلك"
+                s2 = "مفرق"
+                e2 = "تصدير"
+                b2 = "موزع"
+                c2 = "1/2جملة"
+                j2 = "جملة"
+            ElseIf close_lan = "2" Then
+                g2 = "Total qua."
+                h2 = "Customer"
+                s2 = "Retail"
+                e2 = "Export"
+                b2 = "Distributor"
+                c2 = "Half wholesale"
+                j2 = "Wholesale"
+            End If
             ' VB string comparison treats Nothing as "", so both tests give the same result, and
             ' this is true only for a non-empty code.
             If xs1 <> Nothing Or xs1 <> "" Then
@@ -94,25 +114,6 @@ Partial Public Class Form251
                 kk34 = data_set34.Tables(0).Rows.Count - 1
                 If kk34 >= 0 Then
                     data_row34 = data_set34.Tables(0).Rows(kk34)
-                    ' close_lan "1" and "3" give Arabic captions and "2" gives English. Any other
-                    ' value leaves the caption variables at Nothing.
-                    If close_lan = "1" Or close_lan = "3" Then
-                        g2 = "مجموع الكمية"
-                        h2 = "المستهلك"
-                        s2 = "مفرق"
-                        e2 = "تصدير"
-                        b2 = "موزع"
-                        c2 = "1/2جملة"
-                        j2 = "جملة"
-                    ElseIf close_lan = "2" Then
-                        g2 = "Total qua."
-                        h2 = "Customer"
-                        s2 = "Retail"
-                        e2 = "Export"
-                        b2 = "Distributor"
-                        c2 = "Half wholesale"
-                        j2 = "Wholesale"
-                    End If
                     ' The total quantity row always comes first in ListView4, ahead of the store
                     ' rows.
                     item = ListView4.Items.Add(g2)
@@ -997,9 +998,10 @@ Partial Public Class Form251
                     End If
                 End If
             Else
-                ' An empty item code ends up here. ListView1 gets a row with an empty value for
-                ' the total and for each enabled price level, and the default picture is loaded.
-                item = ListView1.Items.Add(g2)
+                ' An empty item code ends up here. ListView4 gets the total row and ListView1 a
+                ' row for each enabled price level, all with empty values, and the default picture
+                ' is loaded.
+                item = ListView4.Items.Add(g2)
                 item.SubItems.Add("")
                 If bas306 = "1" Then
                     item = ListView1.Items.Add(h2)
@@ -1034,6 +1036,8 @@ Partial Public Class Form251
                 End Try
             End If
         Catch ex As Exception
+            tgbn = -1
+            lode_infoo2 = ""
         End Try
     End Sub
 End Class
