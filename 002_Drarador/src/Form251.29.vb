@@ -56,10 +56,11 @@ Partial Public Class Form251
                         ' A two-digit fraction is taken as a number, which drops a leading zero:
                         ' "05" becomes "5". A single digit is read as tenths and padded with a
                         ' zero, so "5" becomes "50". A longer fraction is padded only when its
-                        ' value is 9 or less and otherwise passes through unchanged.
+                        ' value is 9 or less and otherwise passes through unchanged, as does an
+                        ' empty one ("125.").
                         If stdes1.Length = 2 Then
                             stdes1 = Val(stdes1)
-                        ElseIf stdes1 <= 9.0 Then
+                        ElseIf stdes1 <> "" AndAlso stdes1 <= 9.0 Then
                             stdes1 = stdes1 + "0"
                         End If
                         ' Val stops at the first character it can't read, so a grouped whole part
@@ -565,7 +566,7 @@ Partial Public Class Form251
                     sf480.Alignment = StringAlignment.Near
                 End If
                 If ds_tag480 = "1" Then
-                    g1.DrawString(TextBox31.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X480, ds_Y480, ds_L480, ds_W480), sf480)
+                    g1.DrawString(TextBox31.Text.Trim, newFont480, Brushes.Black, New RectangleF(ds_X480, ds_Y480, ds_L480, ds_W480), sf480)
                 End If
 
                 '----------
@@ -593,7 +594,7 @@ Partial Public Class Form251
                     sf491.Alignment = StringAlignment.Near
                 End If
                 If ds_tag491 = "1" Then
-                    g1.DrawString(TextBox19.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X491, ds_Y491, ds_L491, ds_W491), sf491)
+                    g1.DrawString(TextBox19.Text.Trim, newFont491, Brushes.Black, New RectangleF(ds_X491, ds_Y491, ds_L491, ds_W491), sf491)
                 End If
 
                 '--------
@@ -619,7 +620,7 @@ Partial Public Class Form251
                     sf502.Alignment = StringAlignment.Near
                 End If
                 If ds_tag502 = "1" Then
-                    g1.DrawString(TextBox32.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X502, ds_Y502, ds_L502, ds_W502), sf502)
+                    g1.DrawString(TextBox32.Text.Trim, newFont502, Brushes.Black, New RectangleF(ds_X502, ds_Y502, ds_L502, ds_W502), sf502)
                 End If
 
                 '----------
@@ -648,7 +649,7 @@ Partial Public Class Form251
                 End If
 
                 If ds_tag513 = "1" Then
-                    g1.DrawString(Label78.Text, newFont84, Brushes.Black, New RectangleF(ds_X513, ds_Y513, ds_L513, ds_W513), sf513)
+                    g1.DrawString(Label78.Text, newFont513, Brushes.Black, New RectangleF(ds_X513, ds_Y513, ds_L513, ds_W513), sf513)
                 End If
 
                 '-------------
@@ -677,7 +678,7 @@ Partial Public Class Form251
                 End If
 
                 If ds_tag524 = "1" Then
-                    g1.DrawString(Label84.Text, newFont84, Brushes.Black, New RectangleF(ds_X524, ds_Y524, ds_L524, ds_W524), sf524)
+                    g1.DrawString(Label84.Text, newFont524, Brushes.Black, New RectangleF(ds_X524, ds_Y524, ds_L524, ds_W524), sf524)
                 End If
 
                 '-----
@@ -704,7 +705,7 @@ Partial Public Class Form251
                     sf535.Alignment = StringAlignment.Near
                 End If
                 If ds_tag535 = "1" Then
-                    g1.DrawString(TextBox33.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X535, ds_Y535, ds_L535, ds_W535), sf535)
+                    g1.DrawString(TextBox33.Text.Trim, newFont535, Brushes.Black, New RectangleF(ds_X535, ds_Y535, ds_L535, ds_W535), sf535)
                 End If
 
                 '-----------------
@@ -731,7 +732,7 @@ Partial Public Class Form251
                     sf546.Alignment = StringAlignment.Near
                 End If
                 If ds_tag546 = "1" Then
-                    g1.DrawString(TextBox34.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X546, ds_Y546, ds_L546, ds_W546), sf546)
+                    g1.DrawString(TextBox34.Text.Trim, newFont546, Brushes.Black, New RectangleF(ds_X546, ds_Y546, ds_L546, ds_W546), sf546)
                 End If
 
                 '-----------
@@ -758,7 +759,7 @@ Partial Public Class Form251
                     sf557.Alignment = StringAlignment.Near
                 End If
                 If ds_tag557 = "1" Then
-                    g1.DrawString(TextBox36.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X557, ds_Y557, ds_L557, ds_W557), sf557)
+                    g1.DrawString(TextBox36.Text.Trim, newFont557, Brushes.Black, New RectangleF(ds_X557, ds_Y557, ds_L557, ds_W557), sf557)
                 End If
 
                 '-------------
@@ -785,7 +786,7 @@ Partial Public Class Form251
                     sf568.Alignment = StringAlignment.Near
                 End If
                 If ds_tag568 = "1" Then
-                    g1.DrawString(TextBox35.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X568, ds_Y568, ds_L568, ds_W568), sf568)
+                    g1.DrawString(TextBox35.Text.Trim, newFont568, Brushes.Black, New RectangleF(ds_X568, ds_Y568, ds_L568, ds_W568), sf568)
                 End If
 
                 '-------------
@@ -812,7 +813,7 @@ Partial Public Class Form251
                     sf579.Alignment = StringAlignment.Near
                 End If
                 If ds_tag579 = "1" Then
-                    g1.DrawString(datese4, newFont84, Brushes.Black, New RectangleF(ds_X579, ds_Y579, ds_L579, ds_W579), sf579)
+                    g1.DrawString(datese4, newFont579, Brushes.Black, New RectangleF(ds_X579, ds_Y579, ds_L579, ds_W579), sf579)
                 End If
 
                 '---------------
@@ -839,7 +840,7 @@ Partial Public Class Form251
                     sf590.Alignment = StringAlignment.Near
                 End If
                 If ds_tag590 = "1" Then
-                    g1.DrawString(tt_time1, newFont84, Brushes.Black, New RectangleF(ds_X590, ds_Y590, ds_L590, ds_W590), sf590)
+                    g1.DrawString(tt_time1, newFont590, Brushes.Black, New RectangleF(ds_X590, ds_Y590, ds_L590, ds_W590), sf590)
                 End If
 
                 '-------------
@@ -868,7 +869,7 @@ Partial Public Class Form251
                 End If
 
                 If ds_tag601 = "1" Then
-                    g1.DrawString(TextBox11.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X601, ds_Y601, ds_L601, ds_W601), sf601)
+                    g1.DrawString(TextBox11.Text.Trim, newFont601, Brushes.Black, New RectangleF(ds_X601, ds_Y601, ds_L601, ds_W601), sf601)
                 End If
 
                 '-----
@@ -895,7 +896,7 @@ Partial Public Class Form251
                     sf612.Alignment = StringAlignment.Near
                 End If
                 If ds_tag612 = "1" Then
-                    g1.DrawString(TextBox12.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X612, ds_Y612, ds_L612, ds_W612), sf612)
+                    g1.DrawString(TextBox12.Text.Trim, newFont612, Brushes.Black, New RectangleF(ds_X612, ds_Y612, ds_L612, ds_W612), sf612)
                 End If
 
                 '-------
@@ -922,7 +923,7 @@ Partial Public Class Form251
                     sf623.Alignment = StringAlignment.Near
                 End If
                 If ds_tag623 = "1" Then
-                    g1.DrawString(TextBox13.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X623, ds_Y623, ds_L623, ds_W623), sf623)
+                    g1.DrawString(TextBox13.Text.Trim, newFont623, Brushes.Black, New RectangleF(ds_X623, ds_Y623, ds_L623, ds_W623), sf623)
                 End If
 
                 '------------------
@@ -932,7 +933,7 @@ Partial Public Class Form251
                 Dim ds_W634 As String = data_row12.Item("taa636")
                 Dim ds_Y634 As String = data_row12.Item("taa637")
                 Dim ds_X634 As String = data_row12.Item("taa638")
-                Dim ds_R634 As String = data_row12.Item("taa39")
+                Dim ds_R634 As String = data_row12.Item("taa639")
                 Dim ds_C634 As String = data_row12.Item("taa640")
                 Dim ds_pos_tag634 As String = data_row12.Item("taa641")
                 Dim ds_size634 As String = data_row12.Item("taa642")
@@ -949,7 +950,7 @@ Partial Public Class Form251
                     sf634.Alignment = StringAlignment.Near
                 End If
                 If ds_tag634 = "1" Then
-                    g1.DrawString(TextBox14.Text.Trim, newFont84, Brushes.Black, New RectangleF(ds_X634, ds_Y634, ds_L634, ds_W634), sf634)
+                    g1.DrawString(TextBox14.Text.Trim, newFont634, Brushes.Black, New RectangleF(ds_X634, ds_Y634, ds_L634, ds_W634), sf634)
                 End If
 
                 '------ page number
@@ -1578,9 +1579,9 @@ Partial Public Class Form251
                 s1_row = ds_Y95
 
                 ' This is the total page count for the "page N of M" caption, rounded up. With
-                ' cr11 = 25 and row_voice = 9, 25 / 9 = 2.78 gives 3 pages: rows 0–9, 10–19 and
+                ' cr11 = 25 and row_voice = 9, 26 / 10 = 2.6 gives 3 pages: rows 0–9, 10–19 and
                 ' 20–25.
-                page_row = cr11 / row_voice
+                page_row = (cr11 + 1) / (row_voice + 1)
                 page_row = Math.Ceiling(Val(page_row))
                 ' pageNum only ever grows here, so it has to be zeroed before each print job for
                 ' the caption to start at page 1.
@@ -1638,11 +1639,12 @@ Partial Public Class Form251
                             End If
 
                         ElseIf mycol = "1" Then
-                            If ds_tag106 = "1" Then
+                            If ds_tag106 = "1" And close_lan <> "2" Then
                                 ' bas136 "3" stacks grid columns 1 and 2 on two lines in the
                                 ' item-name box. "2" shows only column 2, and any other value
                                 ' shows column 1. The two-line form is why rows advance by twice
-                                ' the row height when bas136 is "3".
+                                ' the row height when bas136 is "3". With close_lan "2" column 2
+                                ' fills the box instead.
                                 If bas136 = "3" Then
                                     ' mycol + 1 reads grid column 2, so the grid needs at least
                                     ' three columns whenever bas136 is "2" or "3".
@@ -2263,7 +2265,8 @@ Partial Public Class Form251
                 Dim ds_pos665 As String = data_row12.Item("taa675")
                 Dim ds_align665 As String = data_row12.Item("taa676")
 
-                Dim newFont665 As System.Drawing.Font = New System.Drawing.Font(ds_R665, ds_C307, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+                ' An empty size, the stored default of taa672, taa684 and taa696, keeps taa314's size.
+                Dim newFont665 As System.Drawing.Font = New System.Drawing.Font(ds_R665, If(Val(ds_C665) = 0, ds_C307, ds_C665), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim sf665 As New StringFormat()
                 If ds_align665 = "1" Then
                     sf665.Alignment = StringAlignment.Far
@@ -2291,7 +2294,7 @@ Partial Public Class Form251
                 Dim ds_pos677 As String = data_row12.Item("taa678")
                 Dim ds_align677 As String = data_row12.Item("taa688")
 
-                Dim newFont677 As System.Drawing.Font = New System.Drawing.Font(ds_R677, ds_C307, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+                Dim newFont677 As System.Drawing.Font = New System.Drawing.Font(ds_R677, If(Val(ds_C677) = 0, ds_C307, ds_C677), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim sf677 As New StringFormat()
                 If ds_align677 = "1" Then
                     sf677.Alignment = StringAlignment.Far
@@ -2319,7 +2322,7 @@ Partial Public Class Form251
                 Dim ds_pos689 As String = data_row12.Item("taa699")
                 Dim ds_align689 As String = data_row12.Item("taa700")
 
-                Dim newFont689 As System.Drawing.Font = New System.Drawing.Font(ds_R689, ds_C307, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+                Dim newFont689 As System.Drawing.Font = New System.Drawing.Font(ds_R689, If(Val(ds_C689) = 0, ds_C307, ds_C689), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim sf689 As New StringFormat()
                 If ds_align689 = "1" Then
                     sf689.Alignment = StringAlignment.Far
@@ -2389,9 +2392,8 @@ Partial Public Class Form251
                     ' The remaining value is the amount minus what Label41 shows, both read with
                     ' Val. For example, 500 and 200 give 300.
                     ds_rest = Val(TextBox17.Text.Trim) - Val(Label41.Text.Trim)
-                    ds_rest.ToString(countn)
-                    ' The Decimal is converted to text with the current culture when drawn.
-                    g1.DrawString(ds_rest, newFont342, Brushes.Black, New RectangleF(ds_X342, ds_Y342, ds_L342, ds_W342), sf342)
+                    ' The Decimal is formatted with countn before it is drawn.
+                    g1.DrawString(ds_rest.ToString(countn), newFont342, Brushes.Black, New RectangleF(ds_X342, ds_Y342, ds_L342, ds_W342), sf342)
                 End If
 
             End If
