@@ -169,7 +169,7 @@ Partial Public Class Form251
                         ' the returned order.
                         strsql15 = "select * from bill2 where bill31='' and bnumber = @dd order by serial"
                     ElseIf bas649 = "1" Then
-                        strsql15 = "select * from bill2 where bill31='' and bnumber = @dd and bill40=@branch "
+                        strsql15 = "select * from bill2 where bill31='' and bnumber = @dd and bill40=@branch order by serial"
                     End If
 
                     data_adapter15 = New SqlClient.SqlDataAdapter(strsql15, CSUD)
@@ -478,7 +478,7 @@ Partial Public Class Form251
                             o = Modify_table(o)
                             o = Modify_table(o)
                             Try
-                                strSQL47 = "select * top 1 * from " & o & " "
+                                strSQL47 = "select top 1 * from " & o & " "
                                 data_adapter47 = New SqlClient.SqlDataAdapter(strSQL47, CSUD)
                                 data_set47 = New DataSet
                                 data_adapter47.Fill(data_set47)
@@ -840,9 +840,15 @@ Partial Public Class Form251
                     End If
 
                     ' After the loop, data_row15 is the last line row visited, which is the same
-                    ' row the header fields came from.
-                    Label72.Text = data_row15("bill142")
-                    Label69.Text = data_row15("bill143")
+                    ' row the header fields came from. A number with no rows has no such row, so
+                    ' the two labels are cleared instead.
+                    If kk15 >= 0 Then
+                        Label72.Text = data_row15("bill142")
+                        Label69.Text = data_row15("bill143")
+                    Else
+                        Label72.Text = ""
+                        Label69.Text = ""
+                    End If
 
 
                     DataGridView1.EndEdit()
