@@ -58,6 +58,7 @@ Partial Public Class Form251
                         If kk20 >= 0 Then
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             ' No allowed invoice exists in that direction, so the box goes back to
                             ' the number already shown and nothing is loaded. The Finally block
@@ -90,6 +91,7 @@ Partial Public Class Form251
                         If kk20 >= 0 Then
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                             ToolStripTextBox1.Text = now_number_bill
@@ -493,9 +495,11 @@ Partial Public Class Form251
                 End If
 
                 ' After a stored invoice is loaded, data_row15 is the last item row again, the
-                ' same row the header came from.
-                Label22.Text = data_row15.Item("bill1")
-                TextBox40.Text = data_row15.Item("bill3")
+                ' same row the header came from. The blank new invoice keeps its own values.
+                If kk15 >= 0 Then
+                    Label22.Text = data_row15.Item("bill1")
+                    TextBox40.Text = data_row15.Item("bill3")
+                End If
 
                 Lap_datagridveiw1()
 
