@@ -274,6 +274,8 @@ Partial Public Class Form251
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column27").Value = data_row14("trem40")
                                     End If
                                 Next
+                                ' The next item goes after the last part row.
+                                If kk3 >= 0 Then mow_data1_row = mow_data1_row1
                             Else
                                 ' From here, a single-item line is written at mow_data1_row. This
                                 ' path also covers an mchek "4" item when bas760 is not "1".
@@ -547,8 +549,7 @@ Partial Public Class Form251
                         If kk11 = 0 Then
                             data_row11 = data_set11.Tables(0).Rows(kk11)
 
-                            ' Bundle expansion as in the first-item path. The differences lie in
-                            ' where the part rows start and how many rows are added.
+                            ' Bundle expansion as in the first-item path.
                             If data_row11("mchek") = "4" And bas760 = "1" Then
                                 query3 = "select * from drarador009 where taa03 = @taa03"
 
@@ -569,16 +570,12 @@ Partial Public Class Form251
                                     a3 = data_row3("taa07")
                                     a4 = data_row3("taa08")
                                     If pp = 0 Then
-                                        ' Parts here continue from mow_data1_row1, the last part
-                                        ' row written for an earlier bundle, not from
-                                        ' mow_data1_row.
-                                        mow_data1_row1 = mow_data1_row1 + (pp + 1)
-                                        DataGridView1.Rows.Add(kk3)
+                                        ' Parts here start at mow_data1_row, the row reserved for
+                                        ' this bundle, and kk3 rows are added once per bundle.
+                                        mow_data1_row1 = mow_data1_row + pp
+                                        If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                     Else
                                         mow_data1_row1 = mow_data1_row1 + 1
-                                        ' kk3 rows are added for every part, not once per bundle.
-                                        ' As above, kk3 must be at least 1 for Rows.Add.
-                                        DataGridView1.Rows.Add(kk3)
                                     End If
 
                                     strsql14 = "select * from treetable1 where mname = @mname"
@@ -717,10 +714,12 @@ Partial Public Class Form251
                                         DataGridView1.Rows(mow_data1_row1).Cells("Column27").Value = data_row14("trem40")
                                     End If
                                 Next
+                                ' The next item goes after the last part row.
+                                If kk3 >= 0 Then mow_data1_row = mow_data1_row1
                             Else
                                 ' A single-item line written at the advanced mow_data1_row. The
-                                ' steps match the first-item path, apart from unt_us, Column28 and
-                                ' where Column25 is written.
+                                ' steps match the first-item path, apart from unt_us and where
+                                ' Column25 is written.
                                 DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = data_row11("trem40")
                                 DataGridView1.Rows(mow_data1_row).Cells("Column1").Value = data_row11("mnumber")
                                 DataGridView1.Rows(mow_data1_row).Cells("Column2").Value = data_row11("mname")
@@ -837,8 +836,13 @@ Partial Public Class Form251
                                     DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = "0"
                                 End If
 
-                                ' Here Column28 always takes trem27, whatever bas28 is.
-                                DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                ' Column28 takes "1" when bas28 is 0, as in the first-item path, and
+                                ' trem27 otherwise.
+                                If bas28 = 0 Then
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = "1"
+                                Else
+                                    DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                End If
 
                                 Dim discount11 As Decimal, cost11 As Decimal, discount As Decimal
 
