@@ -671,7 +671,7 @@ Partial Public Class form253
                     If depk = "1" Or depk = 2 Then
                         TextBox23.Text = TextBox7.Text.Trim
                         Label99.Text = TextBox17.Text.Trim
-                        Label102.Text = Label99.Text - TextBox16.Text.Trim
+                        Label102.Text = Val(Label99.Text) - Val(TextBox16.Text.Trim)
                         Panel2.Visible = True
                         If close_lan = "1" Then
                             Button6.Text = "تعديل"
