@@ -240,33 +240,37 @@ Partial Public Class Form256
     End Sub
 
     Private Sub ListBox2_Enter(sender As Object, e As EventArgs) Handles ListBox2.Enter
-        ' The first item is preselected so that Enter or a double-click always has an item to
-        ' take.
-        If ListBox2.Items.Count >= 1 Then ListBox2.SetSelected(0, True)
-        If ListBox2.Items.Count = 1 Then ListBox2.SetSelected(0, True)
+        Try
+            ' The first item is preselected so that Enter or a double-click always has an item to
+            ' take.
+            If ListBox2.Items.Count >= 1 Then ListBox2.SetSelected(0, True)
+            If ListBox2.Items.Count = 1 Then ListBox2.SetSelected(0, True)
 
-        ' With only one suggestion, it is accepted as soon as the list gets focus, without a
-        ' second key press.
-        If ListBox2.Items.Count = 1 Then
-            ListBox2.Visible = False
-            TextBox1.Text = ListBox2.SelectedItem
-            strSQL1 = "select top 1 * from drarador50 where taa03 = @taa03 order by taa01 DESC"
-            data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
-            data_adapter1.SelectCommand.Parameters.AddWithValue("@taa03", TextBox1.Text)
-            data_set1 = New DataSet
-            data_adapter1.Fill(data_set1)
-            kk1 = data_set1.Tables(0).Rows.Count - 1
-            If kk1 >= 0 Then
-                data_row1 = data_set1.Tables(0).Rows(kk1)
-                ComboBox21.Text = data_row1("taa02")
-                ComboBox1.Text = data_row1("taa04")
+            ' With only one suggestion, it is accepted as soon as the list gets focus, without a
+            ' second key press.
+            If ListBox2.Items.Count = 1 Then
+                ListBox2.Visible = False
+                TextBox1.Text = ListBox2.SelectedItem
+                strSQL1 = "select top 1 * from drarador50 where taa03 = @taa03 order by taa01 DESC"
+                data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
+                data_adapter1.SelectCommand.Parameters.AddWithValue("@taa03", TextBox1.Text)
+                data_set1 = New DataSet
+                data_adapter1.Fill(data_set1)
+                kk1 = data_set1.Tables(0).Rows.Count - 1
+                If kk1 >= 0 Then
+                    data_row1 = data_set1.Tables(0).Rows(kk1)
+                    ComboBox21.Text = data_row1("taa02")
+                    ComboBox1.Text = data_row1("taa04")
 
-                ComboBox2.Text = data_row1("taa29")
-                ComboBox4.Text = data_row1("taa32")
-                ComboBox3.Text = data_row1("taa05")
-                TextBox4.Text = data_row1("taa06")
+                    ComboBox2.Text = data_row1("taa29")
+                    ComboBox4.Text = data_row1("taa32")
+                    ComboBox3.Text = data_row1("taa05")
+                    TextBox4.Text = data_row1("taa06")
+                End If
             End If
-        End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5566")
+        End Try
 
     End Sub
 
@@ -301,7 +305,9 @@ Partial Public Class Form256
                 Dim ms As New MemoryStream(bytes)
                 PictureBox1.Image = Image.FromStream(ms)
             Else
-                PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                Dim oldImg As Image = PictureBox1.Image
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
 
             Dim ms1 As New MemoryStream
@@ -317,9 +323,12 @@ Partial Public Class Form256
             sql1 = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             insert = New SqlCommand(sql1, con1)
             insert.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = img1
-            con1.Open()
-            insert.ExecuteNonQuery()
-            con1.Close()
+            Try
+                con1.Open()
+                insert.ExecuteNonQuery()
+            Finally
+                con1.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2871")
         End Try
