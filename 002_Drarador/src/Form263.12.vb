@@ -297,6 +297,9 @@ Partial Public Class Form263
 
                                     End If
                                 Next i1
+                                If kk3 > 0 Then
+                                    mow_data1_row = mow_data1_row + kk3
+                                End If
                             Else
                                 unt_us = "1"
                                 data_row11 = data_set11.Tables(0).Rows(kk11)
@@ -629,8 +632,8 @@ Partial Public Class Form263
                                         taa08 = data_row3("taa08")
                                         If i1 = 0 Then
                                             ' Same bundle expansion as for the first item,
-                                            ' continuing from mow_data1_row1.
-                                            mow_data1_row1 = mow_data1_row1 + (i1 + 1)
+                                            ' starting at the current row.
+                                            mow_data1_row1 = mow_data1_row + i1
                                             DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
@@ -791,6 +794,9 @@ Partial Public Class Form263
 
                                         End If
                                     Next i1
+                                    If kk3 > 0 Then
+                                        mow_data1_row = mow_data1_row + kk3
+                                    End If
                                 Else
                                     DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = data_row11("trem40")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column1").Value = data_row11("mnumber")
