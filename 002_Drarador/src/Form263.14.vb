@@ -111,7 +111,9 @@ Partial Public Class Form263
                     TextBox44.Text = data_row22("aname")
                 End If
                 Label111.Text = data_row22("trea11")
+                ado = "1"
                 TextBox20.Text = data_row22("trea11")
+                ado = "0"
                 TextBox28.Text = data_row22("trea24")
                 ' trea3 0 leaves the payment type open to the user. 1 locks it to cash and 2 locks
                 ' it to credit.
@@ -291,7 +293,9 @@ Partial Public Class Form263
                     TextBox44.Text = data_row22("aname")
                 End If
                 Label111.Text = data_row22("trea11")
+                ado = "1"
                 TextBox20.Text = data_row22("trea11")
+                ado = "0"
                 TextBox28.Text = data_row22("trea24")
                 If data_row22("trea3") = "0" Then
                     ComboBox1.Enabled = True
