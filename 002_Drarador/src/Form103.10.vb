@@ -35,6 +35,9 @@ Partial Public Class Form103
                 DataGridView1.CurrentCell = DataGridView1.Rows(mow_data1_row).Cells("Column2")
             End If
         Catch ex As Exception
+            DataGridView1.Enabled = True
+            TextBox10.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
