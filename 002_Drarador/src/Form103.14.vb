@@ -367,6 +367,9 @@ Partial Public Class Form103
                     amount1 = av * 1
                     amount25 = amount2 * 1
                 ElseIf t3 = unite2 Then
+                    If sub1 <= 0 Then
+                        sub1 = "1"
+                    End If
                     amount1 = av / sub1
                     uamount = ul / sub1
                     lamount = ll / sub1
@@ -378,6 +381,9 @@ Partial Public Class Form103
                     amount1 = av / sub1
                     amount25 = amount2 / sub1
                 ElseIf t3 = unite3 Then
+                    If sub2 <= 0 Then
+                        sub2 = "1"
+                    End If
                     amount1 = av / sub2
                     uamount = ul / sub2
                     lamount = ll / sub2
