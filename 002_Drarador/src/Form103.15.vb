@@ -295,8 +295,8 @@ Partial Public Class Form103
                 data_adapter20.Fill(data_set20)
                 kk20 = data_set20.Tables(0).Rows.Count - 1
 
-                ' Both lists are cleared before refilling. Both lists receive mklfa2 values in
-                ' mklfa2 order.
+                ' Both lists are cleared before refilling. ComboBox19 receives mklfa2 and
+                ' ComboBox20 mklfa10 from the same rows, in mklfa2 order.
                 ComboBox19.Items.Clear()
                 ComboBox20.Items.Clear()
                 ' i is the class-level field, and the string "0" converts to 0.
@@ -309,7 +309,7 @@ Partial Public Class Form103
                         ComboBox20.Items.Add("")
                     End If
                     ComboBox19.Items.Add(data_row20.Item("mklfa2"))
-                    ComboBox20.Items.Add(data_row20.Item("mklfa2"))
+                    ComboBox20.Items.Add(data_row20.Item("mklfa10"))
                 Next
             End If
         Catch ex As Exception
