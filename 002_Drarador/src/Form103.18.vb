@@ -31,9 +31,10 @@ Partial Public Class Form103
                 A18 = Val(TextBox40.Text.Trim()) + Val(TextBox6.Text)
             ElseIf RadioButton4.Checked = True Then
                 If Val(TextBox18.Text) > 0 Then
-                    ' Label26 still holds the previous call's value here; it is recomputed further
-                    ' down. For example, 100 - 100/4 = 75, plus TextBox40 and TextBox6.
-                    A18 = Val(Label26.Text) - (Val(Label26.Text) / Val(TextBox18.Text)) + Val(TextBox40.Text.Trim()) + Val(TextBox6.Text)
+                    ' The net is worked out here the same way Label26 is set further down. For
+                    ' example, 100 - 100/4 = 75, plus TextBox40 and TextBox6.
+                    Dim net As Double = CDbl((Val(Label22.Text) - Val(TextBox40.Text.Trim())).ToString(Module1.countn))
+                    A18 = net - (net / Val(TextBox18.Text)) + Val(TextBox40.Text.Trim()) + Val(TextBox6.Text)
                 Else
                     TextBox18.Text = "0"
                     A18 = Val(TextBox40.Text.Trim()) + Val(TextBox6.Text)
