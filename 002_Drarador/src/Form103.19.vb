@@ -36,8 +36,8 @@ Partial Public Class Form103
 
             End If
             ' With no account in t2 there is no customer history, so the general last sale is
-            ' used. Only the Arabic label is remapped here.
-            If t2 = "" And t3 = "سعرآخر بيع للزبون" Then
+            ' used.
+            If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then
 
                 t3 = "آخر بيع"
 
