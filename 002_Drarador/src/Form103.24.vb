@@ -174,14 +174,16 @@ Partial Public Class Form103
                     Pvat = bas726
 
                 End If
-                ' Pvat is a whole-number rate in text, so "5" becomes 1.05 and "15" becomes 1.15.
-                ' A rate of any other length leaves vaty1 at 0, so the division below throws and
-                ' the Catch shows the message.
+                ' Pvat is a rate in text, so "5" becomes 1.05, "15" becomes 1.15 and "7.5" 1.075.
+                ' An empty rate leaves vaty1 at 0, so the division below throws and the Catch shows
+                ' the message.
                 If Pvat.Length = 1 Then
                     vaty1 = "1.0" & Pvat
                 ElseIf Pvat.Length = 2 Then
                     vaty1 = "1." & Pvat
 
+                ElseIf Pvat.Length > 2 Then
+                    vaty1 = 1 + CDec(Pvat) / 100
                 End If
                 ' These two sale types carry no tax, so the total equals the discounted net.
                 If ComboBox21.Text = "مبيعات للمواطنين" Or ComboBox21.Text = "الصادرات" Then
