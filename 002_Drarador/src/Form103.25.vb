@@ -56,7 +56,9 @@ Partial Public Class Form103
                 data_set89 = New DataSet
                 data_adapter89.Fill(data_set89)
                 kk89 = data_set89.Tables(0).Rows.Count - 1
-
+                If kk89 < 0 Then
+                    Exit Sub
+                End If
                 If kk89 >= 0 Then
                     data_row89 = data_set89.Tables(0).Rows(kk89)
                     customer1_name = data_row89("bill40")
