@@ -455,12 +455,12 @@ Partial Public Class Form103
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Try
             DataGridView1.Enabled = True
-            ' save11 is 1 only while ToolStripButton2_Click runs from here. If that call throws,
-            ' the reset below is skipped and save11 stays 1.
+            ' save11 is 1 only while ToolStripButton2_Click runs from here.
             save11 = Val("1")
             ToolStripButton2_Click(sender, e)
             save11 = "0"
         Catch myerror As Exception
+            save11 = "0"
             ' On failure the entry fields are zeroed, the panel is hidden and the grid is enabled
             ' again.
             TextBox23.Text = ""
