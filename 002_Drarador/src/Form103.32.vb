@@ -569,9 +569,9 @@ Partial Public Class Form103
                 Label109.Visible = False
                 ComboBox22.Visible = False
             End If
-            ' This runs after both branches, so TextBox46 always ends as bas752 and ComboBox22 as
-            ' bas753, whether the fields are shown or not.
-            TextBox46.Text = bas752
+            ' This runs after both branches, so ComboBox22 always ends as bas753, whether the fields
+            ' are shown or not. TextBox46 gets bas752 again only when bas750 is "1".
+            If bas750 = "1" Then TextBox46.Text = bas752
             Label61.Text = 0
             Label34.Text = 0
             ComboBox22.Text = bas753
