@@ -602,12 +602,12 @@ Partial Public Class Form103
                 End If
                 ' Editing a cash invoice with save11 = "0" and depk 1 or 2 does not update yet.
                 ' Panel2 opens with the document number and totals, and dkyf is set to "1".
-                ' Label102 = Label99 - TextBox16, e.g. 500 - 200 = 300. CDbl throws on a blank
-                ' TextBox16, which the outer handler reports.
+                ' Label102 = Label99 - TextBox16, e.g. 500 - 200 = 300. A blank TextBox16 counts
+                ' as 0.
                 If (save11 = "0" And ComboBox1.Text = "نقدي" Or save11 = "0" And ComboBox1.Text = "Cash") AndAlso (depk = "1" Or depk = 2) Then
                     TextBox23.Text = TextBox7.Text.Trim
                     Label99.Text = TextBox17.Text.Trim
-                    Label102.Text = CDbl(Label99.Text) - CDbl(TextBox16.Text.Trim)
+                    Label102.Text = Val(Label99.Text) - Val(TextBox16.Text.Trim)
                     Panel2.Visible = True
                     If close_lan = "1" Then
                         Button6.Text = "تعديل"
