@@ -53,13 +53,15 @@ Partial Public Class Form103
                 If bas653 = "1" Then
                     If bas191 = "1" Then 'اذا كانت اسعار شامله الضريبة
                         ' VAT percent text becomes a divisor. One digit: "5" gives 1.05. Two
-                        ' digits: "15" gives 1.15. Other lengths leave v1per1 as it was.
+                        ' digits: "15" gives 1.15. Longer: "7.5" gives 1.075.
                         If Pvat = "0" Then
                             v1per1 = 1
                         ElseIf Pvat.Length = 1 Then
                             v1per1 = CDec("1.0" & Pvat)
                         ElseIf Pvat.Length = 2 Then
                             v1per1 = CDec("1." & Pvat)
+                        Else
+                            v1per1 = 1 + CDec(Pvat) / 100
                         End If
                         ' With VAT-inclusive prices, Column7 gets the net price and Column44 the
                         ' gross. For example, 115 / 1.15 = 100.
@@ -147,6 +149,7 @@ Partial Public Class Form103
                         ' are set to 0.
                         Label78.Text = ""
                         Label82.Text = "0"
+                        TextBox18.Text = "0"
 
                         per_point1 = "0"
                 End Select
@@ -644,7 +647,9 @@ Partial Public Class Form103
                     TextBox44.Text = data_row22("aname")
                 End If
                 Label111.Text = data_row22("trea11")
+                ado = "1"
                 TextBox20.Text = data_row22("trea11")
+                ado = "0"
                 TextBox28.Text = data_row22("trea24")
                 ' trea3 0 leaves the payment type open to the user. 1 locks it to cash and 2 locks
                 ' it to credit.
@@ -829,7 +834,9 @@ Partial Public Class Form103
                     TextBox44.Text = data_row22("aname")
                 End If
                 Label111.Text = data_row22("trea11")
+                ado = "1"
                 TextBox20.Text = data_row22("trea11")
+                ado = "0"
                 TextBox28.Text = data_row22("trea24")
                 If data_row22("trea3") = "0" Then
                     ComboBox1.Enabled = True
@@ -1119,6 +1126,7 @@ Partial Public Class Form103
             ' The loop runs from 0 to cr11 inclusive, so cr11 is the last grid row index. raes is
             ' "1" only for row 0, and every bill2 row carries it.
             For i = 0 To cr11
+                tot = 0
                 If i = "0" Then
                     raes = "1"
                 Else
@@ -1566,7 +1574,7 @@ Partial Public Class Form103
                 declL1 = name27 & " " & TextBox7.Text.Trim
                 declL2 = name28 & " " & TextBox7.Text.Trim
                 tqm = TextBox16.Text.Trim * TextBox1.Text.Trim
-                Insert_record1(box1, CStr(CDbl(TextBox16.Text.Trim)), "0", TextBox2.Text.Trim, declL1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "z", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                Insert_record1(box1, CStr(tqm), "0", TextBox2.Text.Trim, declL1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "z", d_mklfa, CStr(CDbl(TextBox16.Text.Trim)), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                 Insert_record9("daily", CStr(tqm), "0", mtpx, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                 Insert_record1(paypay, CStr(CDbl(Label102.Text.Trim)), "0", user_name, declL2, datese, new_number, KIND_A, TextBox17.Text, TextBox7.Text.Trim, orderz, Val(TextBox16.Text), ComboBox4.Text, "z", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                 Insert_record9("daily", Math.Abs(Val(Label102.Text)), "0", d_payment, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
@@ -1629,7 +1637,7 @@ Partial Public Class Form103
                         ' The fee is credited to the bank account and debited to its commission
                         ' account, with a matching daily debit and credit pair.
                         Insert_record1(bank1_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, CStr(per_ss), "0", cus_card2, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank1_Commission, CStr(per_ss), "0", card_acc1, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
@@ -1668,7 +1676,7 @@ Partial Public Class Form103
                     End If
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, CStr(per_ss), "0", card_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
@@ -1741,7 +1749,7 @@ Partial Public Class Form103
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
                         Insert_record1(bank1_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, CStr(per_ss), "0", cus_card2, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank1_Commission, CStr(per_ss), "0", card_acc1, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc1, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
 
@@ -1752,7 +1760,7 @@ Partial Public Class Form103
                     cus_card1 = " دفعة مقدمة لفاتورة دفعتين  رقم التفويض(" & TextBox24.Text.Trim & ")"
                     cus_card2 = " عمولة دفعة مقدمة لفاتورة دفعتين رقم التفويض(" & TextBox24.Text.Trim & ")"
                     Insert_record1(bank2_acc, CStr(tqm25), "0", ComboBox7.Text, cus_card1, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                    Insert_record9("daily", CStr(tqm25), "0", card_acc2, decl, datese, KIND_A & " " & new_number, "", ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
+                    Insert_record9("daily", CStr(tqm25), "0", card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                     If per_bank2 > 0 Then
                         per_ss = (tqm25 * per_bank2)
                         per_ss = Format(per_ss, countn)
@@ -1762,7 +1770,7 @@ Partial Public Class Form103
 
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc1, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", CStr(per_ss), per_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", C_mklfa, "0", CStr(tqm), ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, CStr(per_ss), "0", card_acc2, cus_card2, datese, new_number, KIND_A, TextBox7.Text.Trim, "0", orderz, "0", "", "0", d_mklfa, CStr(tqm), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", CStr(per_ss), "0", per_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", CStr(per_ss), card_acc2, decl, datese, KIND_A & " " & new_number, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, new_number, datese_ne, ToolStripComboBox2.Text.Trim, "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
@@ -2880,7 +2888,7 @@ Partial Public Class Form103
                 ' paypay.
                 tq2 = TextBox16.Text.Trim * TextBox1.Text.Trim
 
-                Insert_record1(box1, CDbl(TextBox16.Text.Trim), "0", TextBox2.Text.Trim, declL1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "z", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                Insert_record1(box1, tq2, "0", TextBox2.Text.Trim, declL1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "z", d_mklfa, CDbl(TextBox16.Text.Trim), "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                 Insert_record9("daily", tq2, "0", mtpx, decl, datese, KIND_A & " " & now_number_bill, KIND_A, user_name, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                 Insert_record1(paypay, CDbl(Label102.Text.Trim), "0", user_name, declL2, datese, now_number_bill, KIND_A, TextBox17.Text, TextBox7.Text.Trim, old_orderz, Val(TextBox16.Text), ComboBox4.Text, "z", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
 
@@ -2972,7 +2980,7 @@ Partial Public Class Form103
                     End If
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", per_ss, per_acc1, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, per_ss, "0", card_acc2, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", per_ss, "0", per_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", per_ss, card_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
@@ -3045,7 +3053,7 @@ Partial Public Class Form103
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
                         Insert_record1(bank1_acc, "0", per_ss, per_acc1, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
-                        Insert_record1(bank1_Commission, per_ss, "0", cus_card2, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank1_Commission, per_ss, "0", card_acc1, cus_card1, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", per_ss, "0", per_acc1, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", per_ss, card_acc1, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                     End If
@@ -3065,7 +3073,7 @@ Partial Public Class Form103
                     End If
                     per_ss = per_ss * Val(TextBox1.Text.Trim)
                     If per_ss > 0 Then
-                        Insert_record1(bank2_acc, "0", per_ss, per_acc1, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
+                        Insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", C_mklfa, "0", tq2, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record1(bank2_Commission, per_ss, "0", card_acc2, cus_card2, datese, now_number_bill, KIND_A, TextBox7.Text.Trim, "0", old_orderz, "0", "", "0", d_mklfa, tq2, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, datese_ne, "", "", ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", ToolStripLabel3.Text, "", "", "", "")
                         Insert_record9("daily", per_ss, "0", per_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, TextBox17.Text.Trim, "0", ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
                         Insert_record9("daily", "0", per_ss, card_acc2, decl, datese, KIND_A & " " & now_number_bill, KIND_A, ToolStripLabel3.Text, DomainUpDown1.Text, "0", old_orderz, "0", "0", "0", ComboBox19.Text.Trim, "0", TextBox17.Text.Trim, ComboBox3.Text, TextBox1.Text.Trim, KIND_E, KIND_R, now_number_bill, datese_ne, ToolStripComboBox2.Text.Trim(), "", ToolStripComboBox4.Text, "", "", "", "", "", "", "", "")
