@@ -540,11 +540,11 @@ Partial Public Class Form104
                     End If
                 ElseIf t3 = "u" Then
                     If kk191 >= 0 Then
-                        ' Only the last matching row's serial is compared, so when several rows
-                        ' hold the code, the earlier rows are not looked at.
+                        ' Several rows holding the code mean it is taken; a single row's serial
+                        ' is compared.
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where trem10 = @t1 or trem11 = @t1 "
                             data_adapter191 = New SqlClient.SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -614,7 +614,7 @@ Partial Public Class Form104
                     If kk191 >= 0 Then
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where mnumber = @t1 or trem11 = @t1 "
                             data_adapter191 = New SqlClient.SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -680,7 +680,7 @@ Partial Public Class Form104
                     If kk191 >= 0 Then
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where mnumber = @t1 or trem10 = @t1 "
                             data_adapter191 = New SqlClient.SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
