@@ -289,7 +289,7 @@ Partial Public Class Form115
                         ' Rows(i) is written for every i up to kk15, so rows beyond what the
                         ' cleared grid holds are added first. With kk15 = 450 (451 item lines)
                         ' this adds 51 rows.
-                        If kk15 > 400 Then
+                        If kk15 >= 400 Then
                             DataGridView1.Rows.Add(kk15 - 400 + 1)
                         End If
 
