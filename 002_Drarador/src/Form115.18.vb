@@ -307,6 +307,8 @@ Partial Class Form115
                 If kk89 >= 0 Then
                     ' The header accounts below are read from the last row of the bill.
                     data_row89 = data_set89.Tables(0).Rows(kk89)
+                Else
+                    Return
                 End If
 
                 ' Each account name goes through Modify_table three times. Use the same treatment
