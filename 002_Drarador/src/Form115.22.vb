@@ -1127,7 +1127,7 @@ Partial Public Class Form115
                     Else
                         ' With no earlier sale to this customer, pro6 is used as it stands,
                         ' whatever the item's pricing mode.
-                        query34 = "select * from treetable1 where mname = @t1"
+                        query34 = "select * from treetable1 where mnumber = @t1 or trem10 = @t1 or trem11 = @t1"
                         data_adapter34 = New SqlClient.SqlDataAdapter(query34, CSUD)
                         data_adapter34.SelectCommand.Parameters.AddWithValue("@t1", t1)
                         data_set34 = New DataSet
@@ -1151,7 +1151,8 @@ Partial Public Class Form115
                 d_price = 0
             End If
         Catch ex As Exception
-            ' The message is shown, and d_price keeps whatever value it held when the error arose.
+            ' The message is shown, and d_price is set to 0.
+            d_price = 0
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5252")
         End Try
     End Sub
