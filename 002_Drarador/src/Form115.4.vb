@@ -299,7 +299,6 @@ Partial Public Class Form115
                                 ' parsing back rounds the value to that format before it is
                                 ' stored.
                                 pp = CDbl(pp.ToString(countn))
-                                DataGridView1.Rows(ron).Cells("Column10").Value = pp
 
                                 If Val(DataGridView1.Rows(ron).Cells("Column8").Value) > 0 Then
                                     ' The checked radio button decides how Column8 turns the unit
@@ -312,9 +311,8 @@ Partial Public Class Form115
                                         pp1 = pp + DataGridView1.Rows(ron).Cells("Column8").Value
                                     ElseIf RadioButton3.Checked = True Then
                                         ' A Column8 of 100 gives no finite result and raises an
-                                        ' exception, which the empty Catch below swallows. Column7
-                                        ' then keeps its old value, while Column10 has already
-                                        ' been rewritten.
+                                        ' exception, which the Catch below reports. Column7 and
+                                        ' Column10 then keep their old values.
                                         pp1 = (pp * 100) / (100 - Val(DataGridView1.Rows(ron).Cells("Column8").Value))
                                     ElseIf RadioButton4.Checked = True Then
                                         pp1 = pp * Val(DataGridView1.Rows(ron).Cells("Column8").Value)
@@ -327,12 +325,15 @@ Partial Public Class Form115
                                     ' unit cost itself.
                                     DataGridView1.Rows(ron).Cells("Column7").Value = pp
                                 End If
+                                DataGridView1.Rows(ron).Cells("Column10").Value = pp
 
                             End If
 
                         End If
 
                     Catch ex As Exception
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1133")
+                        Exit Sub
                     End Try
                 Finally
                     ' Finally clears the guard even when the arithmetic throws, so the handler is
