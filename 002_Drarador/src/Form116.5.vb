@@ -78,7 +78,7 @@ Partial Public Class Form116
                 Dim y = New Form115
                 ' The permission check runs after the form is built but before Show, so a user
                 ' without the right gets only the message and the form is never displayed.
-                If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه") : Exit Sub
+                If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه") : y.Dispose() : Exit Sub
                 y.Show()
 
 
