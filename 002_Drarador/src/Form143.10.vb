@@ -288,13 +288,12 @@ Partial Public Class Form143
                 End If
                 ' The first pass of an edit with save11 = 0 and depk 1 or 2 only opens Panel2,
                 ' centred on the form, and sets dkyf = 1. upd() is not reached in that pass.
-                ' Label102 subtracts two texts by implicit conversion, and non-numeric text ends
-                ' up in the catch block.
+                ' Label102 subtracts the two values, and a blank or non-numeric text counts as 0.
                 If save11 = 0 Then
                     If depk = 1 Or depk = 2 Then
                         Label98.Text = TextBox7.Text.Trim
                         Label99.Text = TextBox17.Text.Trim
-                        Label102.Text = Label99.Text - TextBox16.Text.Trim
+                        Label102.Text = Val(Label99.Text) - Val(TextBox16.Text.Trim)
                         Panel2.Visible = True
                         If close_lan = "1" Then
                             Button6.Text = "تعديل"
