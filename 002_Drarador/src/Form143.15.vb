@@ -12,7 +12,7 @@ Partial Public Class Form143
         Try
             ' Without a customer account, the customer-last-price mode falls back to the item's
             ' last sale price.
-            If t2 = "" And t3 = "سعرآخر بيع للزبون" Then
+            If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then
                 t3 = "آخر بيع"
             End If
             strsql12 = "select * from treetable1 where mname = @t1 "
@@ -283,7 +283,7 @@ Partial Public Class Form143
     ''' </summary>
     Sub get_price(t1 As String, t2 As String, t3 As String)
         Try
-            If t2 = "" And t3 = "سعرآخر بيع للزبون" Then
+            If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then
                 t3 = "آخر بيع"
             End If
             strsql12 = "select * from treetable1 where mname = @t1 "
