@@ -511,7 +511,7 @@ Partial Public Class Form16
                 Dim _forma As New Form115
                 ' The form is already created here, but with ubuys = "0" it is never shown,
                 ' because Exit Sub returns before Show.
-                If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه") : Exit Sub
+                If ubuys = "0" Then MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه") : _forma.Dispose() : Exit Sub
                 _forma.Show()
             ElseIf mhm2 = "مبيع آجل" Or mhm2 = "مبيع نقدي" Or mhm2 = "مبيع بطاقة" Then
                 ' For the sales types, kindd1 (from Column5) chooses the form. An empty value is
