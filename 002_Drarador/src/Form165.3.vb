@@ -371,7 +371,7 @@ Partial Public Class Form165
             ' Saving with the image's own RawFormat keeps the stored bytes in the same encoding as
             ' the source.
             img.Save(stream, img.RawFormat)
-            Dim Bytes() As Byte = stream.GetBuffer()
+            Dim Bytes() As Byte = stream.ToArray()
             stream.Close()
             Dim conn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
