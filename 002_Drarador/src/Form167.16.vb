@@ -26,7 +26,7 @@ Partial Public Class Form167
 
             ' With no account, the customer's last-sale tier falls back to the general last-sale
             ' price.
-            If t2 = "" And t3 = "سعرآخر بيع للزبون" Then
+            If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then
                 t3 = "آخر بيع"
             End If
 
