@@ -311,8 +311,7 @@ Partial Public Class Form167
             Dim ms As New MemoryStream
             If PictureBox1.Image Is Nothing Then Exit Sub
             PictureBox1.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-            ' GetBuffer can include unused bytes past the saved JPEG data.
-            Dim PictureByteArray() As Byte = ms.GetBuffer
+            Dim PictureByteArray() As Byte = ms.ToArray
             ms.Close()
             Dim Con As New SqlConnection(CSUD)
             Dim Cmd As New SqlCommand
@@ -351,9 +350,7 @@ Partial Public Class Form167
                 If PictureBox7.Image Is Nothing Then Exit Sub
                 PictureBox7.Image.Save(pictureByteArray, System.Drawing.Imaging.ImageFormat.Png)
             End If
-            ' GetBuffer returns the stream's whole internal buffer, which can be longer than the
-            ' bytes written, so the stored data may end in unused zero bytes.
-            Dim a() As Byte = pictureByteArray.GetBuffer
+            Dim a() As Byte = pictureByteArray.ToArray
             conx = New SqlConnection(CSUD)
             Dim sqlQuery As SqlCommand = New SqlCommand("INSERT INTO drarador_phqr (photo,taa01,taa02,taa03) VALUES ( @Image, @taa01, @taa02, @taa03)", conx)
 
@@ -400,7 +397,7 @@ Partial Public Class Form167
             ' Re-saves in the image's own format, so a stored photo keeps its format.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
 
-            Dim PictureByteArray() As Byte = ms.GetBuffer
+            Dim PictureByteArray() As Byte = ms.ToArray
             ms.Close()
             Dim Con As New SqlConnection(CSUD)
 
