@@ -98,13 +98,15 @@ Partial Public Class Form167
 
             End If
 
-            ' Pvat holds the rate's digits: "5" gives 1.05 and "15" gives 1.15. Any other length
+            ' Pvat holds the rate: "5" gives 1.05, "15" gives 1.15 and "7.5" 1.075. An empty rate
             ' leaves mr1 at zero, so the division below throws and the message box shows it. If no
             ' date branch matched, Pvat keeps its previous value.
             If Pvat.Length = 1 Then
                 mr1 = CDec("1.0" & Pvat)
             ElseIf Pvat.Length = 2 Then
                 mr1 = CDec("1." & Pvat)
+            ElseIf Pvat.Length > 2 Then
+                mr1 = 1 + CDec(Pvat) / 100
             End If
 
             If ComboBox21.Text = "مبيعات للمواطنين" Or ComboBox21.Text = "الصادرات" Then
@@ -372,9 +374,8 @@ Partial Public Class Form167
                                     End If
                                 Else
                                     ' VAT is taken out of the tax-inclusive price in Column44. A
-                                    ' rate of "5" gives v1per1 1.05 and "15" gives 1.15. Only one-
-                                    ' or two-digit rates set v1per1; other lengths keep the value
-                                    ' it already holds.
+                                    ' rate of "5" gives v1per1 1.05, "15" gives 1.15 and "7.5"
+                                    ' gives 1.075.
                                     Pvat = Val(DataGridView1.Rows(v).Cells("Column29").Value)
                                     If Pvat = "0" Then
                                         v1per1 = 1
@@ -383,6 +384,8 @@ Partial Public Class Form167
                                             v1per1 = CDec("1.0" & Pvat)
                                         ElseIf Pvat.Length = 2 Then
                                             v1per1 = CDec("1." & Pvat)
+                                        Else
+                                            v1per1 = 1 + CDec(Pvat) / 100
                                         End If
                                     End If
                                     'إذا كان (1) - طبيعي - يتم حساب الضريبة على الكمية والسعر بدون خصم 
