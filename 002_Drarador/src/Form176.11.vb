@@ -211,13 +211,15 @@ Partial Public Class Form176
                                         v1per1 = 1D
                                     ElseIf Pvat.Length = 1 Then
                                         ' Pvat holds the VAT percent as text. One digit gives a
-                                        ' divisor of 1.0x, e.g. "5" gives 1.05. Any other length
-                                        ' leaves v1per1 at its previous value.
+                                        ' divisor of 1.0x, e.g. "5" gives 1.05. A longer rate such
+                                        ' as "7.5" gives 1.075.
                                         v1per1 = CDec("1.0" & Pvat)
                                     ElseIf Pvat.Length = 2 Then
                                         ' Two digits give 1.xx, e.g. "15" gives 1.15, so a price
                                         ' of 115 nets to 100 below.
                                         v1per1 = CDec("1." & Pvat)
+                                    Else
+                                        v1per1 = 1 + CDec(Pvat) / 100
                                     End If
                                     ' With both flags at "1" the looked-up price counts as
                                     ' VAT-inclusive. Column7 gets the net price rounded with the
@@ -334,6 +336,8 @@ Partial Public Class Form176
                                         v1per1 = CDec("1.0" & Pvat)
                                     ElseIf Pvat.Length = 2 Then
                                         v1per1 = CDec("1." & Pvat)
+                                    Else
+                                        v1per1 = 1 + CDec(Pvat) / 100
                                     End If
                                     d_price_i1 = d_price / v1per1
                                     d_price_i1 = CDbl(Format(d_price_i1, countn))
