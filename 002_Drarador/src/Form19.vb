@@ -175,6 +175,7 @@ Partial Public Class Form19
                 ' although number has already been set to mhm1.
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    f.Dispose()
                     Exit Sub
                 End If
                 f.Show()
