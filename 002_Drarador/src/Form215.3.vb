@@ -101,6 +101,7 @@ Partial Public Class Form215
                 Dim openform = New Form115
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", vbMsgBoxRight + vbInformation, "تنبيه")
+                    openform.Dispose()
                     Exit Sub
                 End If
                 openform.Show()
