@@ -198,7 +198,7 @@ Public Class Form242
                     ' v2 comes from the item row and is concatenated into the query as a table
                     ' name, because it cannot be a parameter. top 1 with the descending order
                     ' picks the newest cost row by bdate, then by orderz.
-                    strSQL3 = "select top 1 * from " & v2 & " where bdate <=@bdate or bdate <=@bdate and orderz <=@orderz order by bdate DESC,orderz DESC"
+                    strSQL3 = "select top 1 * from " & v2 & " where bdate <@bdate or bdate =@bdate and orderz <=@orderz order by bdate DESC,orderz DESC"
 
 
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
