@@ -685,7 +685,7 @@ table_name + " set " + t1 + " = '" + t2 + "'," + t3 + " = '" + t4 + "'," + t5 + 
                         ComboBox20.Items.Add("")
                     End If
                     ComboBox19.Items.Add(data_row20("mklfa2"))
-                    ComboBox20.Items.Add(data_row20("mklfa2"))
+                    ComboBox20.Items.Add(data_row20("mklfa10"))
                 Next
             End If
         Catch ex As Exception
