@@ -32,10 +32,10 @@ Partial Public Class Form251
                 total = Val(TextBox40.Text) + Val(TextBox6.Text)
             ElseIf RadioButton4.Checked = True Then
                 If Val(TextBox18.Text) > 0 Then
-                    ' Label26 still holds the value from the previous call here, because it is
-                    ' refreshed only below. Example: 100 - 100/4 = 75, plus TextBox40 and
-                    ' TextBox6.
-                    total = Val(Label26.Text) - (Val(Label26.Text) / Val(TextBox18.Text)) + Val(TextBox40.Text) + Val(TextBox6.Text)
+                    ' The net is worked out here the same way Label26 is set below. Example:
+                    ' 100 - 100/4 = 75, plus TextBox40 and TextBox6.
+                    Dim net As Double = CDbl((Val(Label22.Text) - Val(TextBox40.Text)).ToString(countn))
+                    total = net - (net / Val(TextBox18.Text)) + Val(TextBox40.Text) + Val(TextBox6.Text)
                 Else
                     ' A zero divisor would make the total infinite, so a non-positive or empty
                     ' entry is reset to 0 and ignored.
