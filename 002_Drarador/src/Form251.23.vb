@@ -166,11 +166,13 @@ Partial Public Class Form251
                 Pvat = bas726
             End If
             Dim per_kfs As Decimal
-            ' Pvat is one or two digits: "5" gives 1.05 and "15" gives 1.15.
+            ' Pvat is the rate: "5" gives 1.05, "15" gives 1.15 and "7.5" gives 1.075.
             If Pvat.Length = 1 Then
                 per_kfs = ("1.0" & Pvat)
             ElseIf Pvat.Length = 2 Then
                 per_kfs = ("1." & Pvat)
+            ElseIf Pvat.Length > 2 Then
+                per_kfs = 1 + CDec(Pvat) / 100
             End If
             ' Citizen sales and exports carry no VAT, so the total is the subtotal less discount.
             If ComboBox21.Text = "مبيعات للمواطنين" Or ComboBox21.Text = "الصادرات" Then
