@@ -190,6 +190,7 @@ Partial Public Class Form251
 
                         Label78.Text = ""
                         Label82.Text = "0"
+                        TextBox18.Text = "0"
                         per_point1 = "0"
                     Else
                         moubb198 = TextBox31.Text.Trim
