@@ -355,11 +355,11 @@ Partial Public Class form253
         Try
             DataGridView1.Enabled = True
             save11 = "1"
-            ' save11 is "1" only while ToolStripButton2_Click runs from this button, and it
-            ' returns to "0" only when that call succeeds.
+            ' save11 is "1" only while ToolStripButton2_Click runs from this button.
             ToolStripButton2_Click(sender, e)
             save11 = "0"
         Catch ex As Exception
+            save11 = "0"
             ' On failure, the inputs of TextBox16_TextChanged are set to zero, Panel2 is hidden
             ' and the grid is enabled again.
             TextBox23.Text = ""
