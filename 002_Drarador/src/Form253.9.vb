@@ -24,7 +24,7 @@ Partial Public Class form253
 
     ''' <summary>
     ''' Hides the entry panel and empties both cells of row mow_data1_row. If that index is not a
-    ''' valid row, the exception silently ends the remaining steps.
+    ''' valid row, the Catch reports the error and only re-enables the grid and clears TextBox10.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
@@ -46,6 +46,9 @@ Partial Public Class form253
                 DataGridView1.CurrentCell = DataGridView1.Rows(mow_data1_row).Cells("Column2")
             End If
         Catch x As Exception
+            DataGridView1.Enabled = True
+            TextBox10.Text = ""
+            MsgBox(x.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
