@@ -39,7 +39,9 @@ Partial Public Class Form263
             End If
 
         Catch ex As Exception
-
+            DataGridView1.Enabled = True
+            TextBox10.Text = ""
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
