@@ -332,6 +332,9 @@ Partial Public Class Form263
                     amt1 = bal * 1
                     amt5 = bal1 * 1
                 ElseIf t3 = unite2 Then
+                    If sman12 <= 0 Then
+                        sman12 = "1"
+                    End If
                     amt1 = bal / sman12
                     amt2 = ul / sman12
                     amt3 = ll / sman12
@@ -344,6 +347,9 @@ Partial Public Class Form263
                     amt1 = bal / sman12
                     amt5 = bal1 / sman12
                 ElseIf t3 = unite3 Then
+                    If r12 <= 0 Then
+                        r12 = "1"
+                    End If
                     amt1 = bal / r12
                     amt2 = ul / r12
                     amt3 = ll / r12
