@@ -291,7 +291,7 @@ Partial Public Class Form263
                         ComboBox20.Items.Add("")
                     End If
                     ComboBox19.Items.Add(data_row20("mklfa2"))
-                    ComboBox20.Items.Add(data_row20("mklfa2"))
+                    ComboBox20.Items.Add(data_row20("mklfa10"))
                 Next i
             End If
 
