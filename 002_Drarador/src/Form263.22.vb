@@ -2,27 +2,32 @@ Partial Public Class Form263
     Inherits System.Windows.Forms.Form
 
     Dim tut_01 As Int32
+    Dim tut_on As Boolean
     ''' <summary>
     ''' Recalculates due, remaining, card balance and points. tut_01 = 2 marks a run in progress, so
-    ''' a re-entrant call exits at once.
+    ''' a re-entrant call exits at once. Outside a run (tut_on), as after Refdata set tut_01 to 2,
+    ''' the call only clears it.
     ''' </summary>
     Private Sub Tut()
         Dim r As Decimal
+        If tut_01 = 2 Then
+            If Not tut_on Then tut_01 = 1
+            Exit Sub
+        End If
         Try
-            If tut_01 = 2 Then
-                Exit Sub
-            End If
             tut_01 = 2
+            tut_on = True
             If RadioButton1.Checked = True Then
                 r = Val(TextBox40.Text.Trim) + Val(TextBox6.Text)
             ElseIf RadioButton3.Checked = True Then
                 r = Val(TextBox40.Text.Trim) + Val(TextBox6.Text)
             ElseIf RadioButton4.Checked = True Then
                 If Val(TextBox18.Text) > 0D Then
-                    ' Label26 here still holds the previous run's due, because it is recomputed
-                    ' below. For example, with 100 due and TextBox18 = 4, this gives 100 - 25 =
-                    ' 75, plus TextBox40 and TextBox6.
-                    r = Val(Label26.Text) - (Val(Label26.Text) / Val(TextBox18.Text)) + Val(TextBox40.Text.Trim) + Val(TextBox6.Text)
+                    ' The due is worked out here the same way Label26 is set below. For example,
+                    ' with 100 due and TextBox18 = 4, this gives 100 - 25 = 75, plus TextBox40 and
+                    ' TextBox6.
+                    Dim net As Double = CDbl((Val(Label22.Text) - Val(TextBox40.Text.Trim)).ToString(countn))
+                    r = net - (net / Val(TextBox18.Text)) + Val(TextBox40.Text.Trim) + Val(TextBox6.Text)
                 Else
                     ' A zero or negative divisor is reset to "0" instead of being divided by.
                     TextBox18.Text = "0"
@@ -71,6 +76,7 @@ Partial Public Class Form263
         Finally
             ' This runs even after an error, so the guard never stays locked.
             tut_01 = 1
+            tut_on = False
         End Try
     End Sub
 End Class
