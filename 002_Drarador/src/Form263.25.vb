@@ -204,7 +204,7 @@ Partial Public Class Form263
                             pr = CDbl(data_row3("mmed"))
                         End If
                         If aml = "1" Then
-                            pr = pr * TextBox1.Text.Trim
+                            pr = pr / TextBox1.Text.Trim
                         End If
 
                         ' The line's unit in Column4 chooses the pack factor. The cost is kept per
