@@ -147,12 +147,14 @@ Partial Public Class Form263
             ElseIf date9 <> bas728 Or datese_vat = bas728 Then
                 Pvat = bas726
             End If
-            ' This turns the rate string into a multiplier: "5" gives 1.05 and "15" gives 1.15.
-            ' Any other length leaves pvat1 at zero.
+            ' This turns the rate string into a multiplier: "5" gives 1.05, "15" gives 1.15 and
+            ' "7.5" gives 1.075. An empty rate leaves pvat1 at zero.
             If Pvat.Length = 1 Then
                 pvat1 = "1.0" & Pvat
             ElseIf Pvat.Length = 2 Then
                 pvat1 = "1." & Pvat
+            ElseIf Pvat.Length > 2 Then
+                pvat1 = 1 + CDec(Pvat) / 100
             End If
             ' For these two sale types no tax split is made. The net is the total less the cash
             ' discount.
