@@ -49,10 +49,13 @@ Partial Public Class Form263
 
                 data_set89 = New DataSet
                 data_adapter89.Fill(data_set89)
-                ' kk89 is the last row index. With no matching rows it is -1, the header block is
-                ' skipped and the line loop runs zero times.
+                ' kk89 is the last row index. With no matching rows it is -1 and nothing is
+                ' deleted.
                 kk89 = data_set89.Tables(0).Rows.Count - 1
                 Dim daily_13, bnumber42, bnumber22, mats8 As String
+                If kk89 < 0 Then
+                    Exit Sub
+                End If
                 If kk89 >= 0 Then
                     ' Header codes are taken from the last row of the invoice, so every line row
                     ' is expected to carry the same header values.
