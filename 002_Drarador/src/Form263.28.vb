@@ -311,6 +311,7 @@ Partial Public Class Form263
             ToolStripButton2_Click(sender, e)
             save11 = "0"
         Catch ex As Exception
+            save11 = "0"
             ' On failure the payment fields are zeroed and the payment panel closes.
             TextBox23.Text = ""
             Label99.Text = "0"
