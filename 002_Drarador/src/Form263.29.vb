@@ -25,14 +25,14 @@ Partial Public Class Form263
 
         ' Any exception, including one from a single unreadable field, ends the method without a
         ' message. Rows added before the failure stay in the lists, and the picture may still show
-        ' the previous product.
+        ' the previous product. Both guards are then cleared, so the next call loads again.
         Try
 
             ' First guard, on the row index. A value of -1 means nothing has been shown yet.
             ' Picking the same index again returns before the lists are cleared, so the current
             ' display stays. Row 0 is exempt because of the tgbn > 0 test, and repeats of it are
-            ' caught by the product check below instead. tgbn is updated before any data is read,
-            ' so a later failure still counts this row as shown.
+            ' caught by the product check below instead. tgbn is updated before any data is read;
+            ' a later failure sets it back to -1 in the Catch.
             If tgbn = -1 Then
                 tgbn = t1
             Else
@@ -84,6 +84,27 @@ Partial Public Class Form263
 
             ListView4.Items.Clear()
 
+            ' close_lan 1 and 3 select the Arabic labels and 2 selects English.
+            If close_lan = 1 Or close_lan = 3 Then
+
+                xxx1 = "مجموع الكمية"
+                xxx2 = "المستهلك"
+                xxx3 = "مفرق"
+                xxx4 = "تصدير"
+                xxx5 = "موزع"
+                xxx6 = "1/2جملة"
+                xxx7 = "جملة"
+
+            ElseIf close_lan = 2 Then
+                xxx1 = "Total qua."
+                xxx2 = "Customer"
+                xxx3 = "Retail"
+                xxx4 = "Export"
+                xxx5 = "Distributor"
+                xxx6 = "Half wholesale"
+                xxx7 = "Wholesale"
+            End If
+
             ' For strings, VB treats Nothing as equal to "", so both tests are the same. The
             ' branch runs whenever Column1 is not empty.
             If tyu <> Nothing Or tyu <> "" Then
@@ -104,28 +125,6 @@ Partial Public Class Form263
 
 
                     data_row34 = data_set34.Tables(0).Rows(kk34)
-
-                    ' close_lan 1 and 3 select the Arabic labels and 2 selects English. The labels
-                    ' are set only here, inside the found-product branch.
-                    If close_lan = 1 Or close_lan = 3 Then
-
-                        xxx1 = "مجموع الكمية"
-                        xxx2 = "المستهلك"
-                        xxx3 = "مفرق"
-                        xxx4 = "تصدير"
-                        xxx5 = "موزع"
-                        xxx6 = "1/2جملة"
-                        xxx7 = "جملة"
-
-                    ElseIf close_lan = 2 Then
-                        xxx1 = "Total qua."
-                        xxx2 = "Customer"
-                        xxx3 = "Retail"
-                        xxx4 = "Export"
-                        xxx5 = "Distributor"
-                        xxx6 = "Half wholesale"
-                        xxx7 = "Wholesale"
-                    End If
 
                     ' The first ListView4 row always holds the total quantity, before any store
                     ' rows.
@@ -1558,9 +1557,9 @@ Partial Public Class Form263
                 End If
 
             Else
-                ' For an empty product cell, ListView1 gets placeholder rows with blank values for
-                ' each enabled tier, and ListView4 stays empty.
-                item = ListView1.Items.Add(xxx1)
+                ' For an empty product cell, ListView4 gets a blank total row and ListView1
+                ' placeholder rows with blank values for each enabled tier.
+                item = ListView4.Items.Add(xxx1)
                 item.SubItems.Add("")
 
                 If bas306 = "1" Then
@@ -1607,7 +1606,8 @@ Partial Public Class Form263
             End If
 
         Catch ex As Exception
-
+            tgbn = -1
+            lode_infoo2 = ""
         End Try
 
     End Sub
