@@ -132,7 +132,7 @@ Partial Public Class Form263
                 atr1 = "00" & t1
             ElseIf t1 <= 9999999 Then
                 atr1 = "0" & t1
-            ElseIf t1 <> 99999999 Then
+            Else
                 atr1 = t1
             End If
             Return atr1
@@ -246,7 +246,7 @@ Partial Public Class Form263
                         Next i
                     End If
 
-                    strSQL3 = "select * from billt1 where bill65 like @sx0 and bill45 = '1' or bill65 like @sx0 and bill45 = '1' order by bdate DESC"
+                    strSQL3 = "select * from billt1 where bill65 like @sx0 and bill45 = '1' or bill64 like @sx0 and bill45 = '1' order by bdate DESC"
                     data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                     data_adapter3.SelectCommand.Parameters.AddWithValue("@sx0", "%" & sx0 & "%")
                     data_set3 = New DataSet
