@@ -601,7 +601,7 @@ Partial Public Class Form263
                     drawFormat1132.Alignment = StringAlignment.Near
                 End If
                 If taa480 = "1" Then
-                    graphicsObj41.DrawString(TextBox31.Text.Trim, font119, Brushes.Black, New RectangleF(taa484, taa483, taa481, taa482), drawFormat1132)
+                    graphicsObj41.DrawString(TextBox31.Text.Trim, font1132, Brushes.Black, New RectangleF(taa484, taa483, taa481, taa482), drawFormat1132)
                 End If
 
                 Dim taa491, taa492, taa493, taa494, taa495, taa496, taa497, taa498, taa499, taa500, taa501 As String
@@ -627,7 +627,7 @@ Partial Public Class Form263
                     drawFormat1133.Alignment = StringAlignment.Near
                 End If
                 If taa491 = "1" Then
-                    graphicsObj41.DrawString(TextBox19.Text.Trim, font119, Brushes.Black, New RectangleF(taa495, taa494, taa492, taa493), drawFormat1133)
+                    graphicsObj41.DrawString(TextBox19.Text.Trim, font1133, Brushes.Black, New RectangleF(taa495, taa494, taa492, taa493), drawFormat1133)
                 End If
                 Dim taa502, taa503, taa504, taa505, taa506, taa507, taa508, taa509, taa510, taa511, taa512 As String
                 taa502 = data_row12("taa502")
@@ -652,7 +652,7 @@ Partial Public Class Form263
                     drawFormat1134.Alignment = StringAlignment.Near
                 End If
                 If taa502 = "1" Then
-                    graphicsObj41.DrawString(TextBox32.Text.Trim, font119, Brushes.Black, New RectangleF(taa506, taa505, taa503, taa504), drawFormat1134)
+                    graphicsObj41.DrawString(TextBox32.Text.Trim, font1134, Brushes.Black, New RectangleF(taa506, taa505, taa503, taa504), drawFormat1134)
                 End If
                 Dim taa513, taa514, taa515, taa516, taa517, taa518, taa519, taa520, taa521, taa522, taa523 As String
                 taa513 = data_row12("taa513")
@@ -677,7 +677,7 @@ Partial Public Class Form263
                     drawFormat1135.Alignment = StringAlignment.Near
                 End If
                 If taa513 = "1" Then
-                    graphicsObj41.DrawString(Label78.Text, font119, Brushes.Black, New RectangleF(taa517, taa516, taa514, taa515), drawFormat1135)
+                    graphicsObj41.DrawString(Label78.Text, font1135, Brushes.Black, New RectangleF(taa517, taa516, taa514, taa515), drawFormat1135)
                 End If
 
                 Dim taa524, taa525, taa526, taa527, taa528, taa529, taa530, taa531, taa532, taa533, taa534 As String
@@ -703,7 +703,7 @@ Partial Public Class Form263
                     drawFormat1136.Alignment = StringAlignment.Near
                 End If
                 If taa524 = "1" Then
-                    graphicsObj41.DrawString(Label84.Text, font119, Brushes.Black, New RectangleF(taa528, taa527, taa525, taa526), drawFormat1136)
+                    graphicsObj41.DrawString(Label84.Text, font1136, Brushes.Black, New RectangleF(taa528, taa527, taa525, taa526), drawFormat1136)
                 End If
                 Dim taa535, taa536, taa537, taa538, taa539, taa540, taa541, taa542, taa543, taa544, taa545 As String
                 taa535 = data_row12("taa535")
@@ -728,7 +728,7 @@ Partial Public Class Form263
                     drawFormat1137.Alignment = StringAlignment.Near
                 End If
                 If taa535 = "1" Then
-                    graphicsObj41.DrawString(TextBox33.Text.Trim, font119, Brushes.Black, New RectangleF(taa539, taa538, taa536, taa537), drawFormat1137)
+                    graphicsObj41.DrawString(TextBox33.Text.Trim, font1137, Brushes.Black, New RectangleF(taa539, taa538, taa536, taa537), drawFormat1137)
                 End If
 
                 Dim taa546, taa547, taa548, taa549, taa550, taa551, taa552, taa553, taa554, taa555, taa556 As String
@@ -754,7 +754,7 @@ Partial Public Class Form263
                     drawFormat1138.Alignment = StringAlignment.Near
                 End If
                 If taa546 = "1" Then
-                    graphicsObj41.DrawString(TextBox34.Text.Trim, font119, Brushes.Black, New RectangleF(taa550, taa549, taa547, taa548), drawFormat1138)
+                    graphicsObj41.DrawString(TextBox34.Text.Trim, font1138, Brushes.Black, New RectangleF(taa550, taa549, taa547, taa548), drawFormat1138)
                 End If
                 Dim taa557, taa558, taa559, taa560, taa561, taa562, taa563, taa564, taa565, taa566, taa567 As String
                 taa557 = data_row12("taa557")
@@ -779,7 +779,7 @@ Partial Public Class Form263
                     drawFormat1139.Alignment = StringAlignment.Near
                 End If
                 If taa557 = "1" Then
-                    graphicsObj41.DrawString(TextBox36.Text.Trim, font119, Brushes.Black, New RectangleF(taa561, taa560, taa558, taa559), drawFormat1139)
+                    graphicsObj41.DrawString(TextBox36.Text.Trim, font1139, Brushes.Black, New RectangleF(taa561, taa560, taa558, taa559), drawFormat1139)
                 End If
                 Dim taa568, taa569, taa570, taa571, taa572, taa573, taa574, taa575, taa576, taa577, taa578 As String
                 taa568 = data_row12("taa568")
@@ -804,7 +804,7 @@ Partial Public Class Form263
                     drawFormat11310.Alignment = StringAlignment.Near
                 End If
                 If taa568 = "1" Then
-                    graphicsObj41.DrawString(TextBox35.Text.Trim, font119, Brushes.Black, New RectangleF(taa572, taa571, taa569, taa570), drawFormat11310)
+                    graphicsObj41.DrawString(TextBox35.Text.Trim, font11310, Brushes.Black, New RectangleF(taa572, taa571, taa569, taa570), drawFormat11310)
                 End If
                 Dim taa579, taa580, taa581, taa582, taa583, taa584, taa585, taa586, taa587, taa588, taa589 As String
                 taa579 = data_row12("taa579")
@@ -829,7 +829,7 @@ Partial Public Class Form263
                     drawFormat11311.Alignment = StringAlignment.Near
                 End If
                 If taa579 = "1" Then
-                    graphicsObj41.DrawString(datese4, font119, Brushes.Black, New RectangleF(taa583, taa582, taa580, taa581), drawFormat11311)
+                    graphicsObj41.DrawString(datese4, font11311, Brushes.Black, New RectangleF(taa583, taa582, taa580, taa581), drawFormat11311)
                 End If
 
                 Dim taa590, taa591, taa592, taa593, taa594, taa595, taa596, taa597, taa598, taa599, taa600 As String
@@ -855,7 +855,7 @@ Partial Public Class Form263
                     drawFormat11312.Alignment = StringAlignment.Near
                 End If
                 If taa590 = "1" Then
-                    graphicsObj41.DrawString(tt_time1, font119, Brushes.Black, New RectangleF(taa594, taa593, taa591, taa592), drawFormat11312)
+                    graphicsObj41.DrawString(tt_time1, font11312, Brushes.Black, New RectangleF(taa594, taa593, taa591, taa592), drawFormat11312)
                 End If
                 Dim taa601, taa602, taa603, taa604, taa605, taa606, taa607, taa608, taa609, taa610, taa611 As String
                 taa601 = data_row12("taa601")
@@ -880,7 +880,7 @@ Partial Public Class Form263
                     drawFormat11313.Alignment = StringAlignment.Near
                 End If
                 If taa601 = "1" Then
-                    graphicsObj41.DrawString(TextBox11.Text.Trim, font119, Brushes.Black, New RectangleF(taa605, taa604, taa602, taa603), drawFormat11313)
+                    graphicsObj41.DrawString(TextBox11.Text.Trim, font11313, Brushes.Black, New RectangleF(taa605, taa604, taa602, taa603), drawFormat11313)
                 End If
                 Dim taa612, taa613, taa614, taa615, taa616, taa617, taa618, taa619, taa620, taa621, taa622 As String
                 taa612 = data_row12("taa612")
@@ -905,7 +905,7 @@ Partial Public Class Form263
                     drawFormat11314.Alignment = StringAlignment.Near
                 End If
                 If taa612 = "1" Then
-                    graphicsObj41.DrawString(TextBox12.Text.Trim, font119, Brushes.Black, New RectangleF(taa616, taa615, taa613, taa614), drawFormat11314)
+                    graphicsObj41.DrawString(TextBox12.Text.Trim, font11314, Brushes.Black, New RectangleF(taa616, taa615, taa613, taa614), drawFormat11314)
                 End If
                 Dim taa623, taa624, taa625, taa626, taa627, taa628, taa629, taa630, taa631, taa632, taa633 As String
                 taa623 = data_row12("taa623")
@@ -930,7 +930,7 @@ Partial Public Class Form263
                     drawFormat11315.Alignment = StringAlignment.Near
                 End If
                 If taa623 = "1" Then
-                    graphicsObj41.DrawString(TextBox13.Text.Trim, font119, Brushes.Black, New RectangleF(taa627, taa626, taa624, taa625), drawFormat11315)
+                    graphicsObj41.DrawString(TextBox13.Text.Trim, font11315, Brushes.Black, New RectangleF(taa627, taa626, taa624, taa625), drawFormat11315)
                 End If
                 Dim taa634, taa635, taa636, taa637, taa638, taa639, taa640, taa641, taa642, taa643, taa644 As String
                 taa634 = data_row12("taa634")
@@ -938,7 +938,7 @@ Partial Public Class Form263
                 taa636 = data_row12("taa636")
                 taa637 = data_row12("taa637")
                 taa638 = data_row12("taa638")
-                taa639 = data_row12("taa39")
+                taa639 = data_row12("taa639")
                 taa640 = data_row12("taa640")
                 taa641 = data_row12("taa641")
                 taa642 = data_row12("taa642")
@@ -955,7 +955,7 @@ Partial Public Class Form263
                     drawFormat11316.Alignment = StringAlignment.Near
                 End If
                 If taa634 = "1" Then
-                    graphicsObj41.DrawString(TextBox14.Text.Trim, font119, Brushes.Black, New RectangleF(taa638, taa637, taa635, taa636), drawFormat11316)
+                    graphicsObj41.DrawString(TextBox14.Text.Trim, font11316, Brushes.Black, New RectangleF(taa638, taa637, taa635, taa636), drawFormat11316)
                 End If
 
                 Dim taa448, taa449, taa450, taa451, taa452, taa453, taa454, taa455, taa456, taa457, taa458 As String
@@ -1533,9 +1533,9 @@ Partial Public Class Form263
                 font_acc = taa97
                 font_length = taa98
                 ' Total page count for the "page X of Y" caption. Example: cr11 = 45 and row_voice
-                ' = 19 give 45 / 19 = 2.37, rounded up to 3. That matches the three pages holding
+                ' = 19 give 46 / 20 = 2.3, rounded up to 3. That matches the three pages holding
                 ' rows 0-19, 20-39 and 40-45.
-                count_fennel = cr11 / row_voice
+                count_fennel = (cr11 + 1) / (row_voice + 1)
                 count_fennel = Math.Ceiling(Val(count_fennel))
                 ' pageNum is raised before the caption is drawn and is kept outside this method.
                 ' It has to be 0 when the job starts for the first page to read as page 1.
@@ -1590,10 +1590,11 @@ Partial Public Class Form263
                         ElseIf c = "1" Then
 
 
-                            If taa106 = "1" Then
+                            If taa106 = "1" And close_lan <> "2" Then
                                 ' bas136 decides what the description cell shows. "3" stacks
                                 ' column 1 and column 2 in one cell with nline between them, "2"
                                 ' shows only column 2, and any other value shows only column 1.
+                                ' With close_lan "2" column 2 fills the cell instead.
                                 If bas136 = "3" Then
                                     Drawstringg1 = Drawstring & nline & DataGridView1.Item(c + 1, r).Value
 
@@ -2303,9 +2304,8 @@ Partial Public Class Form263
                 taa674 = data_row12("taa674")
                 taa675 = data_row12("taa675")
                 taa676 = data_row12("taa676")
-                ' The size comes from taa314, the size column of the taa307 block, not from this
-                ' block's own columns. The 11c and 11d fonts below do the same.
-                Dim font11b As Font = New Font(taa671, taa314, FontStyle.Bold, GraphicsUnit.Point)
+                ' An empty size, the stored default of taa672, taa684 and taa696, keeps taa314's size.
+                Dim font11b As Font = New Font(taa671, If(Val(taa672) = 0, taa314, taa672), FontStyle.Bold, GraphicsUnit.Point)
                 ' create string format
                 Dim drawFormat11b As New StringFormat
                 If taa676 = "1" Then
@@ -2341,7 +2341,7 @@ Partial Public Class Form263
                 taa686 = data_row12("taa686")
                 taa687 = data_row12("taa678")
                 taa688 = data_row12("taa688")
-                Dim font11c As Font = New Font(taa683, taa314, FontStyle.Bold, GraphicsUnit.Point)
+                Dim font11c As Font = New Font(taa683, If(Val(taa684) = 0, taa314, taa684), FontStyle.Bold, GraphicsUnit.Point)
                 ' create string format
                 Dim drawFormat11c As New StringFormat
                 If taa688 = "1" Then
@@ -2377,7 +2377,7 @@ Partial Public Class Form263
                 taa698 = data_row12("taa698")
                 taa699 = data_row12("taa699")
                 taa700 = data_row12("taa700")
-                Dim font11d As Font = New Font(taa695, taa314, FontStyle.Bold, GraphicsUnit.Point)
+                Dim font11d As Font = New Font(taa695, If(Val(taa696) = 0, taa314, taa696), FontStyle.Bold, GraphicsUnit.Point)
                 ' create string format
                 Dim drawFormat11d As New StringFormat
                 If taa700 = "1" Then
@@ -2475,7 +2475,7 @@ Partial Public Class Form263
                     ' draw the text 
 
 
-                    graphicsObj41.DrawString(count_taa318, font1318, Brushes.Black, New RectangleF(taa346, taa345, taa343, taa344), drawFormat1318)
+                    graphicsObj41.DrawString(countnStr, font1318, Brushes.Black, New RectangleF(taa346, taa345, taa343, taa344), drawFormat1318)
                 End If
 
             End If
