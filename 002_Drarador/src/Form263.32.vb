@@ -490,12 +490,12 @@ Partial Public Class Form263
             '------------------------------
             '**********************
             ToolStripLabel5.Visible = False
-            ToolStripButton2.Enabled = True
+            If Not (usella = "0" And usellu = "0") Then ToolStripButton2.Enabled = True
             ToolStripLabel4.Visible = False
             '--------------------------
-            If ComboBox1.Text = "آجل" Then
+            If ComboBox1.Text = "آجل" Or ComboBox1.Text = "Credit" Then
                 ToolStripButton10.Enabled = False
-            ElseIf ComboBox1.Text = "نقدي" Then
+            ElseIf ComboBox1.Text = "نقدي" Or ComboBox1.Text = "Cash" Then
                 ToolStripButton10.Enabled = True
             End If
 
@@ -591,8 +591,9 @@ Partial Public Class Form263
             Try
 
                 Dim oImage1 As String = pp1 & "wph.jpg"
-
+                Dim oldImg As Image = PictureBox2.Image
                 PictureBox2.Image = Image.FromFile(oImage1)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
 
             Catch ex As Exception
 
