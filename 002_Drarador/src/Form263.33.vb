@@ -1007,7 +1007,7 @@ MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         ' Remaining amount = Label99 - TextBox16. For example, 100 - 120 gives
                         ' -20. CDbl throws on empty or non-numeric text, and that exception lands
                         ' in the outer Catch.
-                        Label102.Text = CDbl(Label99.Text) - CDbl(TextBox16.Text.Trim)
+                        Label102.Text = Val(Label99.Text) - Val(TextBox16.Text.Trim)
 
                         Panel2.Visible = True
 
