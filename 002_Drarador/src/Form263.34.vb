@@ -160,7 +160,7 @@ Partial Public Class Form263
                         ' serial, which becomes the line order in the grid.
                         strsql15 = "select * from bill2 where bill31='' and bnumber = '" & dd & "' order by serial"
                     ElseIf bas649 = "1" Then
-                        strsql15 = "select * from bill2 where bill31='' and bnumber = '" & dd & "' and bill40=@branch "
+                        strsql15 = "select * from bill2 where bill31='' and bnumber = '" & dd & "' and bill40=@branch order by serial"
                     End If
 
                     data_adapter15 = New SqlClient.SqlDataAdapter(strsql15, CSUD)
@@ -470,7 +470,7 @@ Partial Public Class Form263
                             gur1 = Modify_table(gur1)
                             gur1 = Modify_table(gur1)
                             Try
-                                strSQL47 = "select * top 1 * from " & gur1 & " "
+                                strSQL47 = "select top 1 * from " & gur1 & " "
                                 data_adapter47 = New SqlClient.SqlDataAdapter(strSQL47, CSUD)
                                 data_set47 = New DataSet
                                 data_adapter47.Fill(data_set47)
@@ -841,9 +841,14 @@ Partial Public Class Form263
                         Next
                     End If
                     ' These are read from data_row15 as the line loop left it, which is the last
-                    ' line row.
-                    Label72.Text = data_row15.Item("bill142")
-                    Label69.Text = data_row15.Item("bill143")
+                    ' line row. A number with no rows has no such row, so they are cleared instead.
+                    If kk15 >= 0 Then
+                        Label72.Text = data_row15.Item("bill142")
+                        Label69.Text = data_row15.Item("bill143")
+                    Else
+                        Label72.Text = ""
+                        Label69.Text = ""
+                    End If
 
                     ' Commits any cell still in edit, so the totals below read committed values.
                     Me.DataGridView1.EndEdit()
