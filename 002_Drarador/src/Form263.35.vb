@@ -151,7 +151,7 @@ Partial Public Class Form263
                 TextBox10.SelectionLength = 0
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
     End Sub
 
