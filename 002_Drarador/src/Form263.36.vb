@@ -53,6 +53,7 @@ Partial Public Class Form263
                             ' lower invoice number, with ">" (descending) the nearest higher one.
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             ' When no invoice qualifies, the toolbar number goes back to the
                             ' invoice already shown and nothing else on the form changes.
@@ -87,6 +88,7 @@ Partial Public Class Form263
                         If kk20 >= 0 Then
                             data_row20 = data_set20.Tables(0).Rows(kk20)
                             ToolStripTextBox1.Text = Val(data_row20.Item("bnumber"))
+                            tt1 = ToolStripTextBox1.Text
                         Else
                             MsgBox("عذراً لا يوجد فواتير خاصة بك", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                             ToolStripTextBox1.Text = now_number_bill
@@ -452,9 +454,12 @@ Partial Public Class Form263
                 End If
 
                 ' After the loop, data_row15 is the last line again, so these two header values
-                ' are set once more from it after the grid fill.
-                Label22.Text = data_row15.Item("bill1")
-                TextBox40.Text = data_row15.Item("bill3")
+                ' are set once more from it after the grid fill. The blank new invoice keeps its
+                ' own values.
+                If kk15 >= 0 Then
+                    Label22.Text = data_row15.Item("bill1")
+                    TextBox40.Text = data_row15.Item("bill3")
+                End If
                 Lap_datagridveiw1()
                 Lap = 1
                 mjmek = "0"
