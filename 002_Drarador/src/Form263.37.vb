@@ -10,6 +10,8 @@ Partial Public Class Form263
 
     Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         Dim colum_ind As Integer
+        Static recalc_busy As Boolean
+        If recalc_busy Then Exit Sub
         Try
             If dg_doo = 2 Then Exit Sub
             Try
@@ -29,9 +31,11 @@ Partial Public Class Form263
             ' back to 4, and column 0 leaves it at 0, so neither of those reprices.
             If colum_ind = "14" Or colum_ind = "15" Then
 
-                ' dg_doo = 2 makes the CellValueChanged events raised by the cell writes below
-                ' exit at the top instead of repricing again.
+                ' dg_doo = 2 and recalc_busy make the CellValueChanged events raised by the cell
+                ' writes below exit at the top instead of repricing again. recalc_busy stops them
+                ' before the Finally, which would set dg_doo back to 1 for the next write.
                 dg_doo = 2
+                recalc_busy = True
                 Dim reso As String = DataGridView1.Rows(ron).Cells("Column1").Value 'reso
                 Dim resoC As String = DataGridView1.Rows(ron).Cells("Column2").Value 'Code
                 Dim unit As String = DataGridView1.Rows(ron).Cells("Column4").Value 'unit
@@ -103,6 +107,7 @@ Partial Public Class Form263
             ' Finally runs on every exit, including the early exit at the top, so dg_doo is always
             ' 1 after any call.
             dg_doo = 1
+            recalc_busy = False
         End Try
     End Sub
 
@@ -162,6 +167,7 @@ Partial Public Class Form263
                 If MessageBox.Show("لا يوجد بطاقة عضوية لهذا الرقم المدخل هل تريد انشاء بطاقة عضوية جديدة لهذا العميل؟", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> Windows.Forms.DialogResult.OK Then
                     Label78.Text = ""
                     Label82.Text = "0"
+                    TextBox18.Text = "0"
                     per_point1 = "0"
                 Else
                     moubb198 = TextBox31.Text.Trim
@@ -405,12 +411,14 @@ Partial Public Class Form263
                     If data_row11.Item("taa84") = "" Then
                         MsgBox("الرجاء تعيين حساب مدين مصروف العمولة للمندوب في دليل الموظفين", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc1 = data_row11.Item("taa84")
                     End If
                     If data_row11.Item("taa85") = "" Then
                         MsgBox("الرجاء تعيين حساب دائن مستحق العمولة للمندوب في دليل الموظفين", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
                         Me.Close()
+                        Exit Sub
                     Else
                         per_accc2 = data_row11.Item("taa85")
                     End If
@@ -785,6 +793,7 @@ Partial Public Class Form263
     ''' As in form253.
     ''' </summary>
     Public Sub lode_hd1hd2(ByVal t1 As String)
+        Dim ser_read As Boolean = False
         Try
             strSQL4 = "select * from hamzaph where txt = @txt "
             data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
@@ -799,8 +808,10 @@ Partial Public Class Form263
                 Dim MyData As Byte()
                 MyData = data_set4.Tables(0).Rows(kk4).Item("photo")
                 ' The serial is read before decoding, so if FromStream fails the catch deletes
-                ' that same row.
+                ' that same row. A NULL photo throws before the serial is read, so ser_read stops
+                ' that delete.
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
                 ' The stream is not disposed, because an image read with Image.FromStream needs
                 ' its stream to stay open for the image's lifetime.
                 Dim stream As New IO.MemoryStream(MyData)
@@ -810,8 +821,9 @@ Partial Public Class Form263
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة مبيعات الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         Try
             ' This block uses a fixed txt value and ignores t1. Its failure is caught separately,
             ' so the other two pictures still load.
@@ -825,6 +837,7 @@ Partial Public Class Form263
                 Dim MyData As Byte()
                 MyData = data_set4.Tables(0).Rows(kk4).Item("photo")
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
                 Dim stream As New IO.MemoryStream(MyData)
                 Me.PictureBox6.Image = System.Drawing.Image.FromStream(stream)
             Else
@@ -832,8 +845,9 @@ Partial Public Class Form263
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة نقطة بيع الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         Try
             ' The second logo table is read only when bas733 is "2".
             If bas733 = "2" Then
@@ -848,6 +862,7 @@ Partial Public Class Form263
                     Dim MyData As Byte()
                     MyData = data_set4.Tables(0).Rows(kk4).Item("photo")
                     Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                    ser_read = True
                     Dim stream As New IO.MemoryStream(MyData)
                     Me.PictureBox3.Image = System.Drawing.Image.FromStream(stream)
                 Else
@@ -856,7 +871,7 @@ Partial Public Class Form263
             End If
         Catch ex As Exception
             MsgBox("الرجاء التحقق من شعار الفاتورة في لوحة التحكم معالج التقارير", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph1", "serial", Erorr_ser)
         End Try
     End Sub
 
@@ -2037,6 +2052,7 @@ Partial Public Class Form263
                         ' rate.
                         Label78.Text = ""
                         Label82.Text = "0"
+                        TextBox18.Text = "0"
                         per_point1 = "0"
 
 
