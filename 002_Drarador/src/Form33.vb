@@ -724,6 +724,7 @@ Public Class Form33
             ' A ubuys value of "0" blocks opening purchase invoices, in every purchase branch.
             If ubuys = "0" Then
                 MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
+                f1151.Dispose()
                 Exit Sub
             Else
                 f1151.Show()
@@ -733,6 +734,7 @@ Public Class Form33
             Dim f1152 As New Form115
             If ubuys = "0" Then
                 MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
+                f1152.Dispose()
                 Exit Sub
             Else
                 f1152.Show()
@@ -760,6 +762,7 @@ Public Class Form33
             Dim f1152 As New Form115
             If ubuys = "0" Then
                 MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
+                f1152.Dispose()
                 Exit Sub
             Else
                 f1152.Show()
