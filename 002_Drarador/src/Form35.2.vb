@@ -264,6 +264,7 @@ Partial Public Class Form35
                 ' never shown for them.
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    y.Dispose()
                     Exit Sub
                 End If
                 y.Show()
@@ -273,6 +274,7 @@ Partial Public Class Form35
                 Dim y As New Form115
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    y.Dispose()
                     Exit Sub
                 End If
                 y.Show()
@@ -365,6 +367,7 @@ Partial Public Class Form35
                 Dim y As New Form115
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    y.Dispose()
                     Exit Sub
                 End If
                 y.Show()
@@ -373,6 +376,7 @@ Partial Public Class Form35
                 Dim y As New Form115
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    y.Dispose()
                     Exit Sub
                 End If
                 y.Show()
