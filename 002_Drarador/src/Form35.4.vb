@@ -37,10 +37,11 @@ Partial Public Class Form35
 
             Try
                 ' Deletes lines with an empty bkind, then lines whose sale no longer exists in
-                ' bill2. Any error is swallowed, which ends the remaining deletions but lets the
-                ' display go on.
-                If CheckBox3.Checked = True Then
-                    strSQL3 = "select * from " & name1 & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
+                ' bill2, in the table of the item in Label26 over the pickers' dates. Any error
+                ' ends the run with its message.
+                Dim cname As String = If(CheckBox3.Checked, current_item_table(Label26.Text.Trim), "")
+                If CheckBox3.Checked = True AndAlso cname <> "" Then
+                    strSQL3 = "select * from " & cname & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
                     data_set3 = New DataSet
                     data_adapter3.Fill(data_set3)
@@ -51,12 +52,10 @@ Partial Public Class Form35
 
                         serial1 = data_row3.Item("serial")
 
-                        delet_record1(name1, "serial", serial1)
+                        delet_record1(cname, "serial", serial1)
                     Next
 
-                    ' fdate and edate are fields, so at this point they still hold the range set
-                    ' by the previous run of this method.
-                    strSQL3 = "select * from " & name1 & " WHERE bdate >= '" & fdate & "' and bdate <= '" & edate & "' order by bdate ASC ,orderz ASC "
+                    strSQL3 = "select * from " & cname & " WHERE bdate >= '" & Format(DateTimePicker1.Value, "yyyy/MM/dd") & "' and bdate <= '" & Format(DateTimePicker2.Value, "yyyy/MM/dd") & "' order by bdate ASC ,orderz ASC "
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
                     data_set3 = New DataSet
                     data_adapter3.Fill(data_set3)
@@ -89,7 +88,7 @@ Partial Public Class Form35
 
                                 If kk4 < 0 Then
                                     kk4 = kk4
-                                    delet_record1(name1, "serial", serial1)
+                                    delet_record1(cname, "serial", serial1)
                                 Else
                                     kk4 = kk4
                                 End If
@@ -100,7 +99,7 @@ Partial Public Class Form35
                 End If
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             ' DoEvents lets the form repaint between the long steps.
@@ -503,5 +502,13 @@ Partial Public Class Form35
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2135")
         End Try
     End Sub
+    Private Function current_item_table(ByVal item As String) As String
+        Dim dt As New DataTable()
+        Dim da As New SqlDataAdapter("select * from treetable1 where mnumber = @d AND mchek = 1 or mnumber = @d AND mchek = 4 or mnumber = @d AND mchek = 5 or mnumber = @d AND mchek = 6", CSUD)
+        da.SelectCommand.Parameters.AddWithValue("@d", item)
+        da.Fill(dt)
+        If dt.Rows.Count <> 1 Then Return ""
+        Return Modify_table(Modify_table(Modify_table(CType(dt.Rows(0)("mcom"), String))))
+    End Function
 
 End Class
