@@ -63,6 +63,7 @@ Partial Public Class Form35
                 ' Any value of ubuys other than "0" lets the purchase window open.
                 If Module1.ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    ofrm.Dispose()
                     Exit Sub
                 End If
                 ofrm.Show()
