@@ -185,7 +185,7 @@ Partial Public Class Form35
                     ListBox2.Items.Clear()
                     ListBox2.Visible = False
                     TextBox2.Focus()
-                    TextBox1.SelectAll()
+                    TextBox2.SelectAll()
                 ElseIf kk2 = 0 Then
                     data_row2 = data_set2.Tables(0).Rows(kk2)
                     ' Setting the text raises TextChanged, whose exact-name lookup then hides the
