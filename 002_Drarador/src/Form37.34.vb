@@ -582,8 +582,6 @@ Partial Public Class Form37
             ElseIf t1 <= 9999999 Then
                 t3 = "0" & t1
 
-            ElseIf t1 = 99999999 Then
-
             Else
                 t3 = t1
             End If
