@@ -1349,6 +1349,7 @@ ByVal t4 As String, ByVal t5 As String, ByVal t6 As String,
             Dim frm115 As New Form115
             If ubuys = "0" Then
                 MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                frm115.Dispose()
             Else
                 frm115.Show()
             End If
@@ -1358,6 +1359,7 @@ ByVal t4 As String, ByVal t5 As String, ByVal t6 As String,
             Dim frm115 As New Form115
             If ubuys = "0" Then
                 MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                frm115.Dispose()
             Else
                 frm115.Show()
             End If
