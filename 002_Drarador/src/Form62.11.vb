@@ -116,14 +116,14 @@ Partial Public Class Form62
                 ProgressBar1.Value = 30
                 query3 = "select * from stores1 where sname = @sname "
                 data_adapter3 = New SqlDataAdapter(query3, CSUD)
-                data_adapter3.SelectCommand.Parameters.AddWithValue("@sname", If(n_storname, ""))
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@sname", ss)
                 data_set3 = New DataSet
                 data_adapter3.Fill(data_set3)
                 kk3 = data_set3.Tables(0).Rows.Count - 1
-                ' More than one row with the previous name leads to a merge prompt. OK sets mokr =
-                ' 1 so the current row is deleted instead of updated. Cancel leaves before
-                ' anything is logged or written.
-                If kk3 >= 1 Then
+                ' Another warehouse with the new name leads to a merge prompt (a change of letter
+                ' case only finds this one). OK sets mokr = 1 so the current row is deleted
+                ' instead of updated. Cancel leaves before anything is logged or written.
+                If kk3 >= 0 AndAlso UCase(ss) <> UCase(n_storname) Then
                     If close_lan = "1" Then
                         If MessageBox.Show("هذا الاسم مستخدم في مستودع آخر إذا أردت دمج المستودعين الحالي مع المستودع السابق اضغط على الزر موافق للمتابعة ، أو إلغاء الأمر للتراجع ", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) = DialogResult.OK Then
                             mokr = 1
@@ -175,13 +175,13 @@ Partial Public Class Form62
                 End If
                 ProgressBar1.Value = 50
                 ' mokr = 0 updates the row identified by ser_lode. mokr = 1 deletes the current
-                ' warehouse (n_storid) so that its references end up pointing at the other
+                ' warehouse (n_storname) so that its references end up pointing at the other
                 ' warehouse of the same name.
                 If mokr = 0 Then
                     update_record1("stores1", TextBox37.Text.Trim(), TextBox5.Text.Trim(), TextBox22.Text.Trim(), ch1, TextBox26.Text.Trim(), ComboBox13.Text, ComboBox14.Text, ser_lode)
 
                 ElseIf mokr = 1 Then
-                    del_store(n_storid)
+                    del_store(n_storname)
 
                 End If
                 ProgressBar1.Value = 75
