@@ -579,7 +579,9 @@ Partial Public Class Form62
             pht = pp1 & "wph.jpg"
             ' Image.FromFile throws if the file at pp1 & "wph.jpg" is missing. The outer handler
             ' then skips every reset after this line, including picok and the grids below.
+            Dim oldImg As Image = PictureBox3.Image
             PictureBox3.Image = Image.FromFile(pht)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             picok = "n"
             DataGridView5.Rows.Clear()
             DataGridView5.Rows.Add(50)
