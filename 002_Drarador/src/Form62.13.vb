@@ -166,7 +166,9 @@ Partial Public Class Form62
         pht = pp1 & "wph.jpg"
         ' Image.FromFile keeps the file open while the image is in use. A missing file throws
         ' here, with no handler in this method.
+        Dim oldImg As System.Drawing.Image = PictureBox3.Image
         PictureBox3.Image = System.Drawing.Image.FromFile(pht)
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         picok = "n"
     End Sub
 
@@ -443,6 +445,7 @@ Partial Public Class Form62
             ' of that row supplies the name used for the lookup.
             tex = DataGrid2.Item(yy, 1).ToString.Trim
             query3 = "select * from stores1 where sname = @sname"
+            If close_lan = "2" Then query3 = "select * from stores1 where sname1 = @sname"
             data_adapter3 = New SqlClient.SqlDataAdapter(query3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@sname", tex)
             data_set3 = New System.Data.DataSet
