@@ -425,7 +425,7 @@ Partial Public Class Form62
     End Sub
 
     ''' <summary>
-    ''' Closes the picker and checks the value in column 0 of the current row against mname in
+    ''' Closes the picker and checks the value in column 1 of the current row against mname in
     ''' treetable1. With exactly one match, the row is left alone. Otherwise column 0 is cleared and
     ''' focus moves to that cell so it can be re-entered.
     ''' </summary>
@@ -434,7 +434,7 @@ Partial Public Class Form62
         CheckBox3.Checked = False
         DataGridView2.Enabled = True
         lap1 = 0
-        f_name = DataGridView2.Item(0, mow_data1_row).Value
+        f_name = DataGridView2.Item(1, mow_data1_row).Value
         strSQL11 = "select * from treetable1 where mchek = 1 and mname = @mname "
         data_adapter11 = New SqlClient.SqlDataAdapter(strSQL11, CSUD)
         ' A Nothing cell value is searched as an empty name, which leads to the clearing branch
