@@ -54,12 +54,12 @@ Partial Public Class Form62
                     ' serial decides what follows.
                     If kk191 >= 0 Then
                         ' This row must be read before the next query replaces data_set191, a
-                        ' class field. Only the last matching row's serial is compared.
+                        ' class field. Several matching rows mean the code is taken.
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191.Item("serial")
                         ' Same serial means the code already sits on this item, so only the other
                         ' two columns can make it taken.
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where trem10 = @t1 or trem11 = @t1 "
                             data_adapter191 = New SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -128,7 +128,7 @@ Partial Public Class Form62
                     If kk191 >= 0 Then
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191.Item("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where mnumber = @t1 or trem11 = @t1 "
                             data_adapter191 = New SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
@@ -193,7 +193,7 @@ Partial Public Class Form62
                     If kk191 >= 0 Then
                         data_row191 = data_set191.Tables(0).Rows(kk191)
                         serial_kk191 = data_row191.Item("serial")
-                        If serial_kk191 = serr Then
+                        If kk191 = 0 AndAlso serial_kk191 = serr Then
                             strSQL191 = "select * from treetable1 where mnumber = @t1 or trem10 = @t1 "
                             data_adapter191 = New SqlDataAdapter(strSQL191, CSUD)
                             data_adapter191.SelectCommand.Parameters.AddWithValue("@t1", If(t1, ""))
