@@ -77,8 +77,11 @@ Partial Public Class Form62
                     Dim parameter As New SqlParameter("@photo", SqlDbType.VarBinary, bytes.Length, ParameterDirection.Input, False, Nothing, Nothing, Nothing, DataRowVersion.Current, bytes)
                     command.Parameters.Add(parameter)
                     connection.Open()
-                    command.ExecuteNonQuery()
-                    connection.Close()
+                    Try
+                        command.ExecuteNonQuery()
+                    Finally
+                        connection.Close()
+                    End Try
                 End If
 
 
