@@ -392,7 +392,6 @@ Partial Public Class Form67
                 yy = "00" & t1
             ElseIf t1 <= 9999999 Then
                 yy = "0" & t1
-            ElseIf t1 = 99999999 Then
             Else
                 yy = t1
             End If
