@@ -407,6 +407,7 @@ Partial Public Class Form96
                 ' instead.
                 If ubuys = "0" Then
                     MsgBox("أنت لا تملك صلاحية فتح فواتير المشتريات", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    dfg6.Dispose()
                 Else
                     dfg6.Show()
                 End If
