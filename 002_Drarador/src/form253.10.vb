@@ -92,10 +92,10 @@ Partial Public Class form253
                                             ' The first component reuses the current row, and
                                             ' Rows.Add(kk3) appends one row for each further
                                             ' component. For example, three components (kk3 = 2)
-                                            ' add two rows.
+                                            ' add two rows. A single component adds none.
                                             mow_data1_row1 = mow_data1_row + ds13
 
-                                            DataGridView1.Rows.Add(kk3)
+                                            If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
 
@@ -215,14 +215,16 @@ Partial Public Class form253
                                                 If bas191 = "1" Then
                                                     ' The divisor is built from the rate text: "0" gives
                                                     ' 1, "5" gives 1.05 and "15" gives 1.15. A rate of
-                                                    ' any other length, such as "5.5", leaves v1per1 as
-                                                    ' it was for the previous line or item.
+                                                    ' any other length, such as "5.5", gives 1 plus the
+                                                    ' rate over 100.
                                                     If Pvat = "0" Then
                                                         v1per1 = 1
                                                     ElseIf Pvat.Length = 1 Then
                                                         v1per1 = ("1.0" & Pvat)
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = ("1." & Pvat)
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
 
                                                     d_price_i1 = d_price / v1per1
@@ -287,6 +289,8 @@ Partial Public Class form253
                                             DataGridView1.Rows(mow_data1_row1).Cells("Column27").Value = data_row14("trem40")
                                         End If
                                     Next
+                                    ' The next item goes after the last component row.
+                                    If kk3 >= 0 Then mow_data1_row = mow_data1_row1
                                 Else
 
                                     ' unt_us is set to "1" for each item before the Get_price
@@ -389,6 +393,8 @@ Partial Public Class form253
                                                 v1per1 = ("1.0" & Pvat)
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = ("1." & Pvat)
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
 
                                             d_price_i1 = d_price / v1per1
@@ -615,20 +621,14 @@ Partial Public Class form253
                                         nme2_unite = data_row3("taa07")
                                         d_price5 = data_row3("taa08")
                                         If (ds13 = 0) Then
-                                            ' For later items, component rows continue from
-                                            ' mow_data1_row1 as the last component left it, not
-                                            ' from mow_data1_row. The first component goes one row
-                                            ' below that point.
-                                            mow_data1_row1 = mow_data1_row1 + (ds13 + 1)
+                                            ' For later items too, component rows start at
+                                            ' mow_data1_row, the row reserved for this item, and
+                                            ' kk3 rows are added once per item.
+                                            mow_data1_row1 = mow_data1_row + ds13
 
-                                            DataGridView1.Rows.Add(kk3)
+                                            If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
-
-                                            ' Here Rows.Add(kk3) runs for every component, not
-                                            ' only the first. Three components (kk3 = 2) call it
-                                            ' three times and append six rows.
-                                            DataGridView1.Rows.Add(kk3)
 
 
                                         End If
@@ -731,6 +731,8 @@ Partial Public Class form253
                                                         v1per1 = ("1.0" & Pvat)
                                                     ElseIf Pvat.Length = 2 Then
                                                         v1per1 = ("1." & Pvat)
+                                                    Else
+                                                        v1per1 = 1 + Val(Pvat) / 100
                                                     End If
 
                                                     d_price_i1 = d_price / v1per1
@@ -783,6 +785,8 @@ Partial Public Class form253
 
                                         End If
                                     Next
+                                    ' The next item goes after the last component row.
+                                    If kk3 >= 0 Then mow_data1_row = mow_data1_row1
                                 Else
 
                                     data_row11 = data_set11.Tables(0).Rows(kk11)
@@ -868,6 +872,8 @@ Partial Public Class form253
                                                 v1per1 = ("1.0" & Pvat)
                                             ElseIf Pvat.Length = 2 Then
                                                 v1per1 = ("1." & Pvat)
+                                            Else
+                                                v1per1 = 1 + Val(Pvat) / 100
                                             End If
 
                                             d_price_i1 = d_price / v1per1
@@ -922,9 +928,13 @@ Partial Public Class form253
                                         DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = CDbl(Format(pr_un1, countn))
 
                                     End If
-                                    ' Unlike the first checked item, later items always take
-                                    ' trem27 here, whatever bas28 holds.
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                    ' As for the first checked item, Column28 takes "1" when bas28
+                                    ' is "0" and trem27 otherwise.
+                                    If bas28 = "0" Then
+                                        DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = "1"
+                                    Else
+                                        DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                    End If
 
 
                                     Dim cost86 As Decimal
