@@ -142,7 +142,9 @@ Partial Public Class form253
                 End If
                 Label111.Text = data_row22.Item("trea11")
 
+                ado = "1"
                 TextBox20.Text = data_row22.Item("trea11")
+                ado = "0"
                 TextBox28.Text = data_row22.Item("trea24")
 
                 ' trea3 controls payment terms. With "0" the user chooses; "1" forces cash and "2"
@@ -340,7 +342,9 @@ Partial Public Class form253
 
                 Label111.Text = data_row22.Item("trea11")
 
+                ado = "1"
                 TextBox20.Text = data_row22.Item("trea11")
+                ado = "0"
                 TextBox28.Text = data_row22.Item("trea24")
 
                 If data_row22.Item("trea3") = "0" Then
