@@ -141,7 +141,6 @@ Partial Public Class form253
                 t2 = "00" & t1
             ElseIf t1 <= 9999999 Then
                 t2 = "0" & t1
-            ElseIf t1 = 99999999 Then
             Else
                 t2 = t1
             End If
@@ -278,7 +277,7 @@ Partial Public Class form253
                                 Item.SubItems.Add(data_row3.Item("bill46"))
                             Next
                         End If
-                        strSQL3 = "select * from billt1 where bill65 like '%' + @kaa + '%' and bill45 = '1' or bill65 like '%' + @kaa + '%' and bill45 = '1' order by bdate DESC"
+                        strSQL3 = "select * from billt1 where bill65 like '%' + @kaa + '%' and bill45 = '1' or bill64 like '%' + @kaa + '%' and bill45 = '1' order by bdate DESC"
 
                         data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
                         data_adapter3.SelectCommand.Parameters.AddWithValue("@kaa", kaa)
