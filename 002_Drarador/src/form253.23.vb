@@ -487,7 +487,7 @@ Partial Public Class form253
                         End If
 
                         If aml = "1" Then
-                            buy = buy * TextBox1.Text.Trim()
+                            buy = buy / TextBox1.Text.Trim()
                         End If
 
                         If uni1 = t4 Then
