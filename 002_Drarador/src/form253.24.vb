@@ -155,13 +155,15 @@ Partial Public Class form253
                 End If
 
                 ' Pvat is a whole percent used as a divisor. One digit gives "1.0"&Pvat, so "5"
-                ' becomes 1.05. Two digits give "1."&Pvat, so "15" becomes 1.15. Any other length
-                ' leaves t_t_Pvat at 0, the division below throws, and the catch shows the
-                ' message.
+                ' becomes 1.05. Two digits give "1."&Pvat, so "15" becomes 1.15. A longer rate such
+                ' as "7.5" gives 1.075. An empty rate leaves t_t_Pvat at 0, the division below
+                ' throws, and the catch shows the message.
                 If Pvat.Length = 1 Then
                     t_t_Pvat = CDec("1.0" & Pvat)
                 ElseIf Pvat.Length = 2 Then
                     t_t_Pvat = CDec("1." & Pvat)
+                ElseIf Pvat.Length > 2 Then
+                    t_t_Pvat = 1 + CDec(Pvat) / 100
                 End If
 
                 ' These two sale types carry no tax, so the total equals the net after discount.
