@@ -78,10 +78,12 @@ Partial Public Class form253
                 data_adapter89.SelectCommand.Parameters.AddWithValue("@bnumber", If(Modify_num(now_number_bill), ""))
                 data_set89 = New DataSet
                 data_adapter89.Fill(data_set89)
-                ' This is the index of the last row, or -1 when nothing matched. With -1, the line
-                ' loop below runs zero times.
+                ' This is the index of the last row, or -1 when nothing matched. With -1, nothing
+                ' is deleted.
                 kk89 = data_set89.Tables(0).Rows.Count - 1
-
+                If kk89 < 0 Then
+                    Exit Sub
+                End If
                 If kk89 >= 0 Then
                     ' Header values such as bill40 and the account fields are read from the last
                     ' line. They are assumed equal on every line of the invoice.
