@@ -135,6 +135,7 @@ Partial Public Class form253
         DataGridView1.Focus()
     End Sub
     Public Sub lode_hd1hd2(ByVal t1 As String)
+        Dim ser_read As Boolean = False
         Try
             strSQL4 = "select * from hamzaph where txt = @txt "
             data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
@@ -149,8 +150,10 @@ Partial Public Class form253
                 Dim MyData As Byte()
                 MyData = data_set4.Tables(0).Rows(kk4).Item("photo")
                 ' The serial is read before decoding, so if FromStream fails the catch deletes
-                ' that same row.
+                ' that same row. A NULL photo throws before the serial is read, so ser_read stops
+                ' that delete.
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
                 ' The stream is not disposed, because an image read with Image.FromStream needs
                 ' its stream to stay open for the image's lifetime.
                 Dim stream As New IO.MemoryStream(MyData)
@@ -160,8 +163,9 @@ Partial Public Class form253
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة مبيعات الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         Try
             ' This block uses a fixed txt value and ignores t1. Its failure is caught separately,
             ' so the other two pictures still load.
@@ -175,6 +179,7 @@ Partial Public Class form253
                 Dim MyData As Byte()
                 MyData = data_set4.Tables(0).Rows(kk4).Item("photo")
                 Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                ser_read = True
                 Dim stream As New IO.MemoryStream(MyData)
                 Me.PictureBox6.Image = System.Drawing.Image.FromStream(stream)
             Else
@@ -182,8 +187,9 @@ Partial Public Class form253
             End If
         Catch ex As Exception
             MsgBox("هناك خطأ في صورة شعار فاتورة نقطة بيع الرجاء اعادة حفظها من معالج التقارير لوحة التحكم", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph", "serial", Erorr_ser)
         End Try
+        ser_read = False
         Try
             ' The second logo table is read only when bas733 is "2".
             If bas733 = "2" Then
@@ -198,6 +204,7 @@ Partial Public Class form253
                     Dim MyData As Byte()
                     MyData = data_set4.Tables(0).Rows(kk4).Item("photo")
                     Erorr_ser = data_set4.Tables(0).Rows(kk4).Item("serial")
+                    ser_read = True
                     Dim stream As New IO.MemoryStream(MyData)
                     Me.PictureBox3.Image = System.Drawing.Image.FromStream(stream)
                 Else
@@ -206,7 +213,7 @@ Partial Public Class form253
             End If
         Catch ex As Exception
             MsgBox("الرجاء التحقق من شعار الفاتورة في لوحة التحكم معالج التقارير", MsgBoxStyle.Exclamation, "تنبيه")
-            delet_record2("hamzaph", "serial", Erorr_ser)
+            If ser_read Then delet_record2("hamzaph1", "serial", Erorr_ser)
         End Try
     End Sub
     ''' <summary>
