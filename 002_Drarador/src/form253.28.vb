@@ -13,7 +13,7 @@ Partial Public Class form253
     Public Sub Infooo(ByVal t1 As Integer)
         Dim al1, al2, al3, al4, al5, al6, al7 As String
         ' Any exception ends the method silently. Rows added before the failure stay, so the lists
-        ' can be left partly filled.
+        ' can be left partly filled, and both guards are cleared so the next call loads again.
         Try
             ' This first guard checks the row index; tgbn = -1 means nothing has been shown yet. A
             ' repeat of the same row exits here only when the index is above 0. Row 0 falls
@@ -51,8 +51,7 @@ Partial Public Class form253
                     Exit Sub
                 Else
                     ' Both guard values are stored before any data is loaded. If a load then
-                    ' fails, selecting the same row or item again does nothing until a different
-                    ' one has been shown in between.
+                    ' fails, the Catch clears them again.
                     lode_infoo2 = lode9
                 End If
             End If
@@ -60,6 +59,27 @@ Partial Public Class form253
             ' display.
             ListView1.Items.Clear()
             ListView4.Items.Clear()
+            ' close_lan 1 and 3 share one label set and 2 picks the English set. Any other
+            ' value leaves every label Nothing.
+            If close_lan = 1 Or close_lan = 3 Then
+                al1 = "مجموع الكمية"
+                al2 = "المستهلك"
+                al3 = "مفرق"
+                al4 = "تصدير"
+                al5 = "موزع"
+                al6 = "1/2جملة"
+                al7 = "جملة"
+
+            ElseIf close_lan = 2 Then
+                al1 = "Total qua."
+                al2 = "Customer"
+                al3 = "Retail"
+                al4 = "Export"
+                al5 = "Distributor"
+                al6 = "Half wholesale"
+                al7 = "Wholesale"
+
+            End If
             ' In Visual Basic string comparison Nothing equals "", so this test is true only for a
             ' non-empty item number.
             If lode9 <> Nothing Or lode9 <> "" Then
@@ -79,27 +99,6 @@ Partial Public Class form253
                 If kk34 >= 0 Then
                     data_row34 = data_set34.Tables(0).Rows(kk34)
 
-                    ' close_lan 1 and 3 share one label set and 2 picks the English set. Any other
-                    ' value leaves every label Nothing.
-                    If close_lan = 1 Or close_lan = 3 Then
-                        al1 = "مجموع الكمية"
-                        al2 = "المستهلك"
-                        al3 = "مفرق"
-                        al4 = "تصدير"
-                        al5 = "موزع"
-                        al6 = "1/2جملة"
-                        al7 = "جملة"
-
-                    ElseIf close_lan = 2 Then
-                        al1 = "Total qua."
-                        al2 = "Customer"
-                        al3 = "Retail"
-                        al4 = "Export"
-                        al5 = "Distributor"
-                        al6 = "Half wholesale"
-                        al7 = "Wholesale"
-
-                    End If
 
 
                     ' The total, trem34, is always the first row of ListView4, ahead of any store
@@ -1123,7 +1122,9 @@ Partial Public Class form253
                         ' open for as long as the image is used, so disposing it here or wrapping
                         ' it in Using would break later drawing of PictureBox2.
                         insertm1 = New MemoryStream(strin2)
+                        Dim oldImg As Image = PictureBox2.Image
                         PictureBox2.Image = Image.FromStream(insertm1)
+                        If oldImg IsNot Nothing Then oldImg.Dispose()
                     Else
 
                         Try
@@ -1131,7 +1132,9 @@ Partial Public Class form253
                             ' with a path separator. A missing or unreadable file is ignored, and
                             ' the previous picture stays.
                             Dim phh1 As String = pp1 & "wph" & ".jpg"
+                            Dim oldImg As Image = PictureBox2.Image
                             Me.PictureBox2.Image = System.Drawing.Bitmap.FromFile(phh1)
+                            If oldImg IsNot Nothing Then oldImg.Dispose()
                         Catch ex As Exception
 
                         End Try
@@ -1142,9 +1145,9 @@ Partial Public Class form253
                 End If  ' close of treetable1select
 
             Else
-                ' An empty item number fills ListView1 with blank values under the same tier flags
-                ' and shows the default picture. ListView4 stays empty.
-                item = ListView1.Items.Add(al1)
+                ' An empty item number puts a blank total row in ListView4, fills ListView1 with
+                ' blank values under the same tier flags and shows the default picture.
+                item = ListView4.Items.Add(al1)
                 item.SubItems.Add("")
 
                 If bas306 = "1" Then
@@ -1177,13 +1180,16 @@ Partial Public Class form253
                     Dim lode1 As String
 
                     lode1 = pp1 & "wph" & ".jpg"
-
+                    Dim oldImg As Image = PictureBox2.Image
                     Me.PictureBox2.Image = System.Drawing.Bitmap.FromFile(lode1)
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                 Catch ex As Exception
 
                 End Try
             End If
         Catch ex As Exception
+            tgbn = -1
+            lode_infoo2 = ""
         End Try
 
     End Sub
