@@ -638,7 +638,7 @@ Partial Public Class form253
 
                 If taa102 = "1" Then
 
-                    gDr.DrawString(TextBox31.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa109, taa108, taa104, taa105), center_tax11)
+                    gDr.DrawString(TextBox31.Text.Trim, print_tax11, Brushes.Black, New RectangleF(taa109, taa108, taa104, taa105), center_tax11)
                 End If
 
                 ' taa115 is the show flag for this field and is then reused for the next one. Each
@@ -669,7 +669,7 @@ Partial Public Class form253
 
                 If taa115 = "1" Then
 
-                    gDr.DrawString(TextBox19.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa105, taa104, taa106, taa107), center_tax12)
+                    gDr.DrawString(TextBox19.Text.Trim, print_tax12, Brushes.Black, New RectangleF(taa105, taa104, taa106, taa107), center_tax12)
                 End If
 
                 taa115 = data_row12.Item("taa502")
@@ -698,7 +698,7 @@ Partial Public Class form253
 
                 If taa115 = "1" Then
 
-                    gDr.DrawString(TextBox32.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa111, taa110, taa113, taa114), center_tax13h)
+                    gDr.DrawString(TextBox32.Text.Trim, print_tax13h, Brushes.Black, New RectangleF(taa111, taa110, taa113, taa114), center_tax13h)
                 End If
 
                 taa121 = data_row12.Item("taa513")
@@ -727,7 +727,7 @@ Partial Public Class form253
 
                 If taa121 = "1" Then
 
-                    gDr.DrawString(Label78.Text, printFont6, Brushes.Black, New RectangleF(taa117, taa116, taa119, taa120), center_tax14h)
+                    gDr.DrawString(Label78.Text, print_tax14h, Brushes.Black, New RectangleF(taa117, taa116, taa119, taa120), center_tax14h)
                 End If
 
                 taa127 = data_row12.Item("taa524")
@@ -756,7 +756,7 @@ Partial Public Class form253
 
                 If taa127 = "1" Then
 
-                    gDr.DrawString(Label84.Text, printFont6, Brushes.Black, New RectangleF(taa123, taa122, taa125, taa126), center_tax15h)
+                    gDr.DrawString(Label84.Text, print_tax15h, Brushes.Black, New RectangleF(taa123, taa122, taa125, taa126), center_tax15h)
                 End If
 
                 taa133 = data_row12.Item("taa535")
@@ -785,7 +785,7 @@ Partial Public Class form253
 
                 If taa133 = "1" Then
 
-                    gDr.DrawString(TextBox33.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa129, taa128, taa131, taa132), center_tax16h)
+                    gDr.DrawString(TextBox33.Text.Trim, print_tax16h, Brushes.Black, New RectangleF(taa129, taa128, taa131, taa132), center_tax16h)
                 End If
 
                 taa139 = data_row12.Item("taa546")
@@ -814,7 +814,7 @@ Partial Public Class form253
 
                 If taa139 = "1" Then
 
-                    gDr.DrawString(TextBox34.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa135, taa134, taa137, taa138), center_tax17)
+                    gDr.DrawString(TextBox34.Text.Trim, print_tax17, Brushes.Black, New RectangleF(taa135, taa134, taa137, taa138), center_tax17)
                 End If
 
                 taa145 = data_row12.Item("taa557")
@@ -843,7 +843,7 @@ Partial Public Class form253
 
                 If taa145 = "1" Then
 
-                    gDr.DrawString(TextBox36.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa141, taa140, taa143, taa144), center_tax18)
+                    gDr.DrawString(TextBox36.Text.Trim, print_tax18, Brushes.Black, New RectangleF(taa141, taa140, taa143, taa144), center_tax18)
                 End If
                 taa151 = data_row12.Item("taa568")
 
@@ -871,7 +871,7 @@ Partial Public Class form253
 
                 If taa151 = "1" Then
 
-                    gDr.DrawString(TextBox35.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa147, taa146, taa149, taa150), center_tax19)
+                    gDr.DrawString(TextBox35.Text.Trim, print_tax19, Brushes.Black, New RectangleF(taa147, taa146, taa149, taa150), center_tax19)
                 End If
 
                 taa157 = data_row12.Item("taa579")
@@ -900,7 +900,7 @@ Partial Public Class form253
 
                 If taa157 = "1" Then
 
-                    gDr.DrawString(datese4, printFont6, Brushes.Black, New RectangleF(taa153, taa152, taa155, taa156), center_tax110)
+                    gDr.DrawString(datese4, print_tax110, Brushes.Black, New RectangleF(taa153, taa152, taa155, taa156), center_tax110)
                 End If
 
 
@@ -930,7 +930,7 @@ Partial Public Class form253
 
                 If taa163 = "1" Then
 
-                    gDr.DrawString(tt_time1, printFont6, Brushes.Black, New RectangleF(taa159, taa158, taa161, taa162), center_tax111)
+                    gDr.DrawString(tt_time1, print_tax111, Brushes.Black, New RectangleF(taa159, taa158, taa161, taa162), center_tax111)
                 End If
                 taa169 = data_row12.Item("taa601")
 
@@ -958,7 +958,7 @@ Partial Public Class form253
 
                 If taa169 = "1" Then
 
-                    gDr.DrawString(TextBox11.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa165, taa164, taa167, taa168), center_tax112)
+                    gDr.DrawString(TextBox11.Text.Trim, print_tax112, Brushes.Black, New RectangleF(taa165, taa164, taa167, taa168), center_tax112)
                 End If
                 taa175 = data_row12.Item("taa612")
 
@@ -986,7 +986,7 @@ Partial Public Class form253
 
                 If taa175 = "1" Then
 
-                    gDr.DrawString(TextBox12.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa171, taa170, taa173, taa174), center_tax113)
+                    gDr.DrawString(TextBox12.Text.Trim, print_tax113, Brushes.Black, New RectangleF(taa171, taa170, taa173, taa174), center_tax113)
                 End If
 
                 taa181 = data_row12.Item("taa623")
@@ -1015,7 +1015,7 @@ Partial Public Class form253
 
                 If taa181 = "1" Then
 
-                    gDr.DrawString(TextBox13.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa177, taa176, taa179, taa180), center_tax114)
+                    gDr.DrawString(TextBox13.Text.Trim, print_tax114, Brushes.Black, New RectangleF(taa177, taa176, taa179, taa180), center_tax114)
                 End If
 
                 taa187 = data_row12.Item("taa634")
@@ -1024,7 +1024,7 @@ Partial Public Class form253
                 taa186 = data_row12.Item("taa636")
                 taa182 = data_row12.Item("taa637")
                 taa183 = data_row12.Item("taa638")
-                font_name = data_row12.Item("taa39")
+                font_name = data_row12.Item("taa639")
                 font_size = data_row12.Item("taa640")
                 '--------
                 extra_type = data_row12.Item("taa641")
@@ -1044,7 +1044,7 @@ Partial Public Class form253
 
                 If taa187 = "1" Then
 
-                    gDr.DrawString(TextBox14.Text.Trim, printFont6, Brushes.Black, New RectangleF(taa183, taa182, taa185, taa186), center_tax115)
+                    gDr.DrawString(TextBox14.Text.Trim, print_tax115, Brushes.Black, New RectangleF(taa183, taa182, taa185, taa186), center_tax115)
                 End If
 
                 '''pag 1
@@ -1655,11 +1655,11 @@ Partial Public Class form253
                 t = taa86
                 s = taa87
 
-                ' This is the page total for the "page N of M" text: cr11 / row_voice, rounded up.
-                ' Example: cr11 = 45 and taa319 = 20 give 45 / 19 ≈ 2.37, so 3. taa319 must be 2
-                ' or more so that row_voice is not zero here. Val turns the Decimal into a Double
-                ' for Math.Ceiling, and the result is stored back as a Decimal.
-                pagev1 = cr11 / row_voice
+                ' This is the page total for the "page N of M" text: the row count over the rows per
+                ' page, rounded up. Example: cr11 = 45 and taa319 = 20 give 46 / 20 = 2.3, so 3. Val
+                ' turns the Decimal into a Double for Math.Ceiling, and the result is stored back as
+                ' a Decimal.
+                pagev1 = (cr11 + 1) / (row_voice + 1)
                 pagev1 = Math.Ceiling(Val(pagev1))
                 ' pageNum is only ever incremented here, once per call, and this method never
                 ' resets it. The page number printed below is therefore the count of calls since
@@ -1724,11 +1724,12 @@ Partial Public Class form253
 
                         ElseIf J = 1 Then
 
-                            If taa89 = "1" Then
+                            If taa89 = "1" And close_lan <> "2" Then
                                 If bas136 = "3" Then
                                     ' bas136 decides how columns 1 and 2 share one cell. "3"
                                     ' stacks column 1 over column 2 with nline between them. "2"
                                     ' prints column 2 only. Any other value prints column 1 only.
+                                    ' With close_lan "2" column 2 fills the cell instead.
                                     pp = p & nline & DataGridView1(J + 1, i1).Value
                                 ElseIf bas136 = "2" Then
                                     pp = DataGridView1(J + 1, i1).Value
@@ -2409,7 +2410,8 @@ Partial Public Class form253
                 extra_weight = data_row12.Item("taa674")
                 extra_more = data_row12.Item("taa675")
                 align_code = data_row12.Item("taa676") ' محاذاة الخط
-                Dim print_tax288 As System.Drawing.Font = New System.Drawing.Font(font_name, taa237, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+                ' An empty size, the stored default of taa672, taa684 and taa696, keeps taa314's size.
+                Dim print_tax288 As System.Drawing.Font = New System.Drawing.Font(font_name, If(Val(extra_type) = 0, taa237, extra_type), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim center_tax288 As StringFormat = New StringFormat()
 
                 If align_code = "1" Then
@@ -2440,7 +2442,7 @@ Partial Public Class form253
                 extra_weight = data_row12.Item("taa686")
                 extra_more = data_row12.Item("taa678")
                 align_code = data_row12.Item("taa688") ' محاذاة الخط
-                Dim print_tax289 As System.Drawing.Font = New System.Drawing.Font(font_name, taa237, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+                Dim print_tax289 As System.Drawing.Font = New System.Drawing.Font(font_name, If(Val(extra_type) = 0, taa237, extra_type), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim center_tax289 As StringFormat = New StringFormat()
 
                 If align_code = "1" Then
@@ -2471,7 +2473,7 @@ Partial Public Class form253
                 extra_weight = data_row12.Item("taa698")
                 extra_more = data_row12.Item("taa699")
                 align_code = data_row12.Item("taa700") ' محاذاة الخط
-                Dim print_tax290 As System.Drawing.Font = New System.Drawing.Font(font_name, taa237, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
+                Dim print_tax290 As System.Drawing.Font = New System.Drawing.Font(font_name, If(Val(extra_type) = 0, taa237, extra_type), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim center_tax290 As StringFormat = New StringFormat()
 
                 If align_code = "1" Then
@@ -2548,9 +2550,8 @@ Partial Public Class form253
 
                     ' Example: TextBox17 "100" and Label41 "60" print 60 and 40.
                     Dim sub1 As Decimal = Val(TextBox17.Text.Trim) - Val(Label41.Text.Trim)
-                    sub1.ToString(countn)
 
-                    e.Graphics.DrawString(sub1, print_tax280, Brushes.Black, New RectangleF(taa346, taa345, taa343, taa344), center_tax280)
+                    e.Graphics.DrawString(sub1.ToString(countn), print_tax280, Brushes.Black, New RectangleF(taa346, taa345, taa343, taa344), center_tax280)
                 End If
 
             End If
