@@ -29,7 +29,7 @@ Partial Public Class form253
 
             ' ToolStripButton2 is disabled only when both flags are "0" and enabled only when both
             ' are "1". Mixed values leave it as it was. It is enabled again further down, unless
-            ' the reset exits early.
+            ' both flags are "0" or the reset exits early.
             If usella = "0" And usellu = "0" Then
                 ToolStripButton2.Enabled = False
             Else
@@ -437,13 +437,13 @@ Partial Public Class form253
 
             System.Windows.Forms.Application.DoEvents()
             ToolStripLabel5.Visible = False
-            ToolStripButton2.Enabled = True
+            If Not (usella = "0" And usellu = "0") Then ToolStripButton2.Enabled = True
             ToolStripLabel4.Visible = False
-            ' Only the Arabic credit and cash texts change ToolStripButton10. The English texts
-            ' and card leave it as it was.
-            If ComboBox1.Text = "آجل" Then
+            ' Only the credit and cash texts, Arabic or English, change ToolStripButton10. The
+            ' card leaves it as it was.
+            If ComboBox1.Text = "آجل" Or ComboBox1.Text = "Credit" Then
                 ToolStripButton10.Enabled = False
-            ElseIf ComboBox1.Text = "نقدي" Then
+            ElseIf ComboBox1.Text = "نقدي" Or ComboBox1.Text = "Cash" Then
                 ToolStripButton10.Enabled = True
 
             End If
@@ -533,15 +533,17 @@ Partial Public Class form253
             ' keeps its previous image.
             Try
                 Dim loc_iimage As String = pp1 & "wph.jpg"
+                Dim oldImg As Image = PictureBox2.Image
                 PictureBox2.Image = Image.FromFile(loc_iimage)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             Catch ex As Exception
 
             End Try
             lode_infoo1 = ""
             lode_infoo2 = ""
             ProgressBar1.Value = "0"
-            ' TextBox46 and ComboBox22 are set again after this block. They end as bas752 and
-            ' bas753 in both branches, so the 1 assigned in the Else branch does not last.
+            ' ComboBox22 is set again after this block and ends as bas753 in both branches.
+            ' TextBox46 gets bas752 again only when bas750 is "1", so the Else branch keeps 1.
             If bas750 = "1" Then
 
 
@@ -575,7 +577,7 @@ Partial Public Class form253
                 Label109.Visible = False
                 ComboBox22.Visible = False
             End If
-            TextBox46.Text = bas752
+            If bas750 = "1" Then TextBox46.Text = bas752
             Label61.Text = 0
             Label34.Text = 0
             ComboBox22.Text = bas753
