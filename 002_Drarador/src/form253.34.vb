@@ -136,7 +136,7 @@ Partial Public Class form253
             End If
 
         Catch EXC As Exception
-
+            MsgBox(EXC.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
     End Sub
 
