@@ -132,11 +132,11 @@ Partial Public Class form253
                             ' Worked cases: "125.75" gives words for 125 and 75. "125.05" also has
                             ' two digits, so Val makes it 5 and the words say 5. With three or
                             ' more decimals, as in "125.125", the digits pass through unchanged. A
-                            ' trailing dot, as in "125.", leaves ftr2 empty, and comparing "" with
-                            ' 9 raises a conversion error that the Catch reports.
+                            ' trailing dot, as in "125.", leaves ftr2 empty, and it passes through
+                            ' unchanged too.
                             If ftr2.Length = 2 Then
                                 ftr2 = Val(ftr2)
-                            ElseIf ftr2 <= 9 Then
+                            ElseIf ftr2 <> "" AndAlso ftr2 <= 9 Then
                                 ftr2 = ftr2 & "0"
                             End If
                             Dim frt2 = Get_String_A(Val(frt))
