@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 
 ' Faults that cross screens, on the company made through File > New database: the log-in list, the settings
-' a new company leaves empty, Module5's loop variable shared by Form241's edit, and the clean-ups of unset accounts.
+' a new company leaves empty, Module5's loop variable shared by Form241's edit, the clean-ups of unset accounts,
+' and the cash box of a cash purchase return.
 <Collection("program")>
 Public Class CrossScreensTests
     Implements IDisposable
@@ -91,15 +92,26 @@ Public Class CrossScreensTests
         Assert.True(Rows("select * from bill2 where bnumber = @p0", number).Count = 0 AndAlso boxes.Texts.Count = 2, String.Join(" | ", boxes.Texts))
     End Sub
 
-    ' A purchase return (Form241) of two items saved on credit to a supplier and brought back by its number.
-    Private Function SavedReturn() As Form241
+    ' 5. A cash purchase return to a supplier debits the cash box in the box's own ledger, as the journal does.
+    <Fact>
+    Public Sub ACashPurchaseReturnToASupplierDebitsTheCashBox()
+        Dim r = SavedReturn("نقدي")
+        Dim box = Modify_table(Modify_table(Modify_table(r.ComboBox4.Text)))
+        Dim entries = Rows("select * from " & box & " where bkind = 'مرتجع شراء نقدي' and bnumber = @p0", r.ToolStripTextBox1.Text)
+        Assert.True(entries.Count = 1 AndAlso Val(entries(0)("debt")) > 0 AndAlso Val(entries(0)("credit")) = 0,
+                    String.Join(" | ", entries.Select(Function(x) x("debt") & "/" & x("credit"))) & " | " & String.Join(" | ", boxes.Texts))
+    End Sub
+
+    ' A purchase return (Form241) of two items saved (on credit unless told) to a supplier and brought back by its
+    ' number.
+    Private Function SavedReturn(Optional kind As String = "آجل") As Form241
         Dim f = Company()
         Dim acc = Accounts(f, "3301:C33 مرتجع مشتريات:متاجرة:6", "3302:C33 مورد:ميزانية:7", "3305:C33 نقل:متاجرة:6", "3306:C33 الصندوق:ميزانية:6")
         m_rebuy = acc(0) : m_tran_rb = acc(2) : repaybox = acc(3)
         Dim r = CType(Opened("Form241", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0406")), Form241)
         r.TextBox2.Text = acc(1)
         Raise(r.TextBox2, "OnLeave", EventArgs.Empty)
-        r.ComboBox1.Text = "آجل"
+        r.ComboBox1.Text = kind
         For Each l In {"0|C33A|2", "1|C33B|1"}
             Dim v = l.Split("|"c)
             Edit(r.DataGridView1, "Column1", v(1), CInt(v(0)))
