@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 
 ' On the company made through File > New database: the payment order (Form256) starts a new request and
-' saves its line, the asset card (Form128) starts a new card and asks to save it, the total sales journal (Form165)
+' saves its line, takes a line's price with tax at a fractional VAT rate and totals a line typed after a blank row,
+' the asset card (Form128) starts a new card and asks to save it, the total sales journal (Form165)
 ' leaves the first user's branch free, and a new sales invoice (Form263) has its rate.
 <Collection("program")>
 Public Class NewCompanyBillAssetTests
@@ -47,6 +48,59 @@ Public Class NewCompanyBillAssetTests
         Dim r = Rows("select * from drarador50 where taa03 = 'b19g payee'")
         Assert.Equal(1, r.Count)
         Assert.Equal("b19g stationery", CStr(r(0)("taa10")))
+    End Sub
+
+    ' Vouchers > Payment orders, taxable purchases, with a VAT rate of 7.5 (the file options' rates, as Form10 saves them):
+    ' the price with tax typed on a line gives its price before tax, 107.5 / 1.075 = 100.
+    <Fact>
+    Public Sub APaymentOrderLineTakesAFractionalVatRate()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim was = {bas654, bas720, bas723, bas726}
+        bas654 = "7.5" : bas720 = "7.5" : bas723 = "7.5" : bas726 = "7.5"
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0307")
+                Dim p = Application.OpenForms.OfType(Of Form256)().Single()
+                p.ComboBox4.SelectedIndex = p.ComboBox4.Items.IndexOf("مشتريات ضريبية")
+                Cells(p.DataGridView1, 0, "Column1|b72 fee", "Column2|1", "Column6|107.5")
+                Assert.True(Val(p.DataGridView1.Rows(0).Cells("Column3").Value) = 100, String.Join(" // ", boxes.Texts))
+            Finally
+                bas654 = was(0) : bas720 = was(1) : bas723 = was(2) : bas726 = was(3)
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' Vouchers > Payment orders: a line typed after a row left blank counts in the total before tax (10 + 20).
+    <Fact>
+    Public Sub APaymentOrderTotalsALineAfterABlankRow()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0307")
+                Dim p = Application.OpenForms.OfType(Of Form256)().Single()
+                Cells(p.DataGridView1, 0, "Column1|b72 ink", "Column2|1", "Column3|10")
+                Cells(p.DataGridView1, 2, "Column1|b72 toner", "Column2|1", "Column3|20")
+                Assert.True(Val(p.Label26.Text) = 30, p.Label26.Text & " // " & String.Join(" // ", boxes.Texts))
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' Types each COLUMN|value into the grid's row, as a user does (the edit's end runs CellEndEdit).
+    Private Shared Sub Cells(g As DataGridView, row As Integer, ParamArray values As String())
+        For Each c In values
+            g.CurrentCell = g.Rows(row).Cells(c.Split("|"c)(0))
+            g.BeginEdit(True)
+            g.EditingControl.Text = c.Split("|"c)(1)
+            g.EndEdit()
+            Application.DoEvents()
+        Next
     End Sub
 
     ' Modules > Fixed assets > Asset card: the new card takes the first entry of ComboBox6 and ComboBox3, and saving an
