@@ -330,6 +330,102 @@ Public Class PurchaseStockTests
         End Try
     End Sub
 
+    ' Invoices > purchase return (Form241): one box of 12 returned in cash, at 24 as the boxes of the item were bought,
+    ' keeps the cost of a piece (2) on the return's line (the weighted cost took the box's price for a piece's).
+    <Fact>
+    Public Sub AReturnedBoxKeepsTheCostOfAPiece()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        For Each u In {"قطعة ب26", "علبة ب26"}
+            If Rows("select * from unites where uname = '" & u & "'").Count = 0 Then
+                Call New Form194().insert_record001("unites", CStr(Rows("select * from unites").Count + 1), u, u, ProgramFixture.User, "", "", "")
+            End If
+        Next
+        If Rows("select * from treetable1 where mnumber = 'B26U2'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = "B26U2" : d.TextBox18.Text = "علب مرتجع ب26" : d.TextBox6.Text = "3"
+                            d.ComboBox7.Text = acc(0)
+                            d.ComboBox1.Text = "قطعة ب26" : d.ComboBox3.Text = "علبة ب26" : d.TextBox14.Text = "12"
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Dim item = CStr(Rows("select * from treetable1 where mnumber = 'B26U2'").Single()("mcom"))
+        Dim was = {bas10, bas42, repaybox, m_rebuy}
+        bas10 = "0"
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        repaybox = acc(2) : m_rebuy = acc(1)
+        Try
+            WithScreens(Sub(boxes)
+                            Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                            Edit(p.DataGridView1, "Column1", "B26U2")
+                            Edit(p.DataGridView1, "Column3", "2")
+                            Edit(p.DataGridView1, "Column4", "علبة ب26")
+                            Edit(p.DataGridView1, "Column7", "24")
+                            p.ComboBox7.Text = acc(0) : p.ComboBox4.Text = acc(2)
+                            p.ToolStripButton2.PerformClick()
+                            Dim r = CType(Opened("Form241", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0406")), Form241)
+                            Edit(r.DataGridView1, "Column1", "B26U2")
+                            Edit(r.DataGridView1, "Column3", "1")
+                            Edit(r.DataGridView1, "Column4", "علبة ب26")
+                            Edit(r.DataGridView1, "Column7", "24")
+                            r.ComboBox1.Text = "نقدي"
+                            r.ToolStripButton2.PerformClick()
+                            Dim lines = Rows("select * from bill4 where material = '" & item & "'")
+                            Assert.True(lines.Count > 0, String.Join(" // ", boxes.Texts))
+                            Assert.Equal("2", CStr(Val(CStr(lines.Last()(33)))))
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas42 = was(1) : repaybox = was(2) : m_rebuy = was(3)
+        End Try
+    End Sub
+
+    ' Invoices > purchase return (Form241): a purchase invoice of one line brought into the return (its number in
+    ' TextBox9, Enter) after one of two lines leaves no line of the first in the grid.
+    <Fact>
+    Public Sub AnInvoiceBroughtIntoAReturnLeavesNoLineOfAnEarlierOne()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        Dim pen = NewItem(f, "B26P1", "قلم شراء ب26")
+        NewItem(f, "B26P2", "دفتر شراء ب26")
+        Dim was = {bas10, bas42}
+        bas10 = "0"
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        Try
+            WithScreens(Sub(boxes)
+                            Dim invoices As New List(Of DataRow)
+                            For Each codes In {"B26P1 B26P2", "B26P1"}
+                                Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                                Dim n = 0
+                                For Each code In codes.Split(" "c)
+                                    Edit(p.DataGridView1, "Column1", code, n)
+                                    Edit(p.DataGridView1, "Column3", "1", n)
+                                    Edit(p.DataGridView1, "Column7", "2", n)
+                                    n += 1
+                                Next
+                                p.ComboBox7.Text = acc(0) : p.ComboBox4.Text = acc(2)
+                                p.ToolStripButton2.PerformClick()
+                                invoices.Add(Rows("select * from bill where material = '" & pen & "'").Last())
+                                p.Close()
+                            Next
+                            Dim r = CType(Opened("Form241", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0406")), Form241)
+                            For Each invoice In invoices
+                                r.TextBox9.Text = CStr(Val(CStr(invoice("bnumber"))))
+                                r.ToolStripComboBox2.Text = CStr(invoice("bill40"))
+                                Raise(r.TextBox9, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                            Next
+                            Assert.True("B26P1" = CStr(r.DataGridView1.Rows(0).Cells("Column1").Value) AndAlso
+                                        CStr(r.DataGridView1.Rows(1).Cells("Column1").Value) = "",
+                                        CStr(r.DataGridView1.Rows(1).Cells("Column1").Value) & " // " & String.Join(" // ", boxes.Texts))
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas42 = was(1)
+        End Try
+    End Sub
+
     ' A second store beside the company's first (as FormEventsBTests adds that one); the two store names.
     Private Function TwoStores() As String()
         If Rows("select * from stores1 where sname = 'B26 مستودع'").Count = 0 Then
