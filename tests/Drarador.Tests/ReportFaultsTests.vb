@@ -43,6 +43,24 @@ Public Class ReportFaultsTests
                     End Sub)
     End Sub
 
+    ' Stores > delete empty items, the items list (RadioButton2) printed: the preview shows the list's report (the items
+    ' branch tested the groups' button again, so the report name was left from an earlier print, or empty).
+    <Fact>
+    Public Sub TheEmptyItemsListPrintsItsOwnReport()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form243", Sub() ProgramFixture.ClickMenu(f, "ButtonItem26"))
+                        Ctl(Of RadioButton)(r, "RadioButton2").Checked = True
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Dim preview As Form
+                        Using New PrintDialogs
+                            preview = Opened("Form76", Sub() Tool(r, "ToolStripButton2").PerformClick())
+                        End Using
+                        Dim viewer As Object = Ctl(Of Control)(preview, "ReportViewer1")
+                        Assert.EndsWith("Report210.rdlc", CStr(viewer.LocalReport.ReportPath))
+                    End Sub)
+    End Sub
+
     ' Account reports > account statement of the cash account: the sales invoice's item line follows its entry (the
     ' percent discount multiplied the line's bill2, the blank colour, and threw).
     <Fact>
