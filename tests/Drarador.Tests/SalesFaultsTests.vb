@@ -7,10 +7,11 @@ Imports System.Reflection
 ' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
 ' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
 ' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
-' the amount due typed, a line after a blank row and bundles (B34J, B34K) picked with an item. The industrial sales
-' invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's (Form143) line in a second
-' unit, and an order's remaining amount typed with the divisor discount. A sales return's (Form176) line profit in a
-' second unit and its net with VAT.
+' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
+' item. The industrial sales invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's
+' (Form143) line in a second unit, and an order's remaining amount typed with the divisor discount. A sales return's
+' (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item in Form251 too, and an item
+' picked after a bundle in Form263. The customer card (Form247) saved again keeps what its first save wrote.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -271,6 +272,51 @@ Public Class SalesFaultsTests
         Assert.Equal(Math.Round(30 / 1.15, 2), Math.Round(Val(Ctl(Of Label)(inv, "Label22").Text), 2))
     End Sub
 
+    ' The same in the sales invoice of the invoice options' second VAT layout (Form251, bas653 and bas785 "1", as Form10
+    ' and Form72 save them).
+    <Fact>
+    Public Sub ALineAfterABlankRowCountsInForm251sTotal()
+        bas750 = "0" : bas653 = "1" : bas785 = "1"
+        Dim inv = Open("Form251", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Line(inv, "B34S", "1")
+        Line(inv, "B34S", "2", 2)
+        Assert.Equal(Math.Round(30 / 1.15, 2), Math.Round(Val(Ctl(Of Label)(inv, "Label22").Text), 2))
+    End Sub
+
+    ' A sales invoice's (Form263) line typed after a blank row counts in the total (Label22), as the line before it:
+    ' three pieces at 10.
+    <Fact>
+    Public Sub ALineAfterABlankRowCountsInTheSalesInvoicesTotal()
+        Dim inv = Invoice("0")
+        Line(inv, "B34S", "1")
+        Line(inv, "B34S", "2", 2)
+        Assert.Equal(30.0, Val(Ctl(Of Label)(inv, "Label22").Text))
+    End Sub
+
+    ' A bundle (B34K, two parts) picked before an item in the sales invoice's (Form263) multiple pick: the item gets
+    ' its own line after the bundle's parts.
+    <Fact>
+    Public Sub AnItemPickedAfterABundleKeepsTheBundlesParts()
+        Item("B34T", "ممحاة ب34")
+        Item("B34K", "طقم ب34 ب", "B34S", "B34T")
+        boxes.Texts.Clear()
+        Dim inv = Invoice("0")
+        bas760 = "1"
+        Tool(inv, "ToolStripMenuItem33").PerformClick()
+        Application.DoEvents()
+        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
+        Dim codes = {"B34S", "B34K", "B34S"}
+        picks.Rows.Add(codes.Length)
+        For i = 0 To codes.Length - 1
+            picks.Rows(i).Cells("Column54").Value = codes(i)
+            picks.Rows(i).Cells(0).Value = True
+        Next
+        Ctl(Of Button)(inv, "Button1").PerformClick()
+        Application.DoEvents()
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
+    End Sub
+
     ' Bundles (assembled items of the items directory, Form62) picked with an item in the VAT invoice's (Form103)
     ' multiple pick (ToolStripMenuItem33, the ticked rows, Button1; bas760 "1" lists a bundle's parts): a one-part
     ' bundle, a two-part bundle and the item each get their own lines, with no message.
@@ -281,6 +327,34 @@ Public Class SalesFaultsTests
         Item("B34K", "طقم ب34 ب", "B34S", "B34T")
         boxes.Texts.Clear()
         Dim inv = Invoice("1")
+        bas760 = "1"
+        Tool(inv, "ToolStripMenuItem33").PerformClick()
+        Application.DoEvents()
+        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
+        Dim codes = {"B34J", "B34K", "B34S"}
+        picks.Rows.Add(codes.Length)
+        For i = 0 To codes.Length - 1
+            picks.Rows(i).Cells("Column54").Value = codes(i)
+            picks.Rows(i).Cells(0).Value = True
+        Next
+        Ctl(Of Button)(inv, "Button1").PerformClick()
+        Application.DoEvents()
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
+        Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' The same picks in Form251's multiple pick (the sales invoice of bas653 and bas785 "1", as Form10 and Form72 save
+    ' them): the item after the two-part bundle gets its own line and does not take the bundle's second part's.
+    <Fact>
+    Public Sub PickedBundlesAndAnItemEachGetTheirOwnLinesInForm251()
+        Item("B34T", "ممحاة ب34")
+        Item("B34J", "طقم ب34 أ", "B34S")
+        Item("B34K", "طقم ب34 ب", "B34S", "B34T")
+        boxes.Texts.Clear()
+        bas750 = "0" : bas653 = "1" : bas785 = "1"
+        Dim inv = Open("Form251", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
         bas760 = "1"
         Tool(inv, "ToolStripMenuItem33").PerformClick()
         Application.DoEvents()
@@ -399,6 +473,24 @@ Public Class SalesFaultsTests
         Assert.Equal("3", Ctl(Of TextBox)(order, "TextBox17").Text)
         Dim left = l("Label22") - l("Label23") - (l("Label33") - l("Label33") / 2) - 3 + If(bas37 = "1", l("Label25"), 0)
         Assert.True(l("Label22") > 0 And left = Val(Ctl(Of TextBox)(order, "TextBox6").Text), left & " / " & Ctl(Of TextBox)(order, "TextBox6").Text & ": " & String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' The customer card (Form247) opened from the sales invoice (ButtonX2): a card saved, brought back by its number and
+    ' saved again with its VAT number keeps what its first save wrote in taa25.
+    <Fact>
+    Public Sub ACustomerCardSavedAgainKeepsItsColumns()
+        Dim inv = Invoice("0")
+        Dim card = Open("Form247", Sub() ProgramFixture.Click(inv, "ButtonX2"))
+        Ctl(Of TextBox)(card, "TextBox2").Text = "عميل ب247"
+        Ctl(Of TextBox)(card, "TextBox3").Text = "512345247"
+        ProgramFixture.Click(card, "ButtonX2")
+        Dim saved = Rows("select * from drarador49 where taa05 = @p0", "عميل ب247").Single()
+        BringBack(card, CInt(saved("taa01")))
+        Ctl(Of TextBox)(card, "TextBox4").Text = "300247"
+        ProgramFixture.Click(card, "ButtonX2")
+        Dim again = Rows("select * from drarador49 where taa05 = @p0", "عميل ب247").Single()
+        Assert.Equal("300247", CStr(again("taa11")))
+        Assert.Equal(CStr(saved("taa25")), CStr(again("taa25")))
     End Sub
 
     ' An item made in the items directory (Form62) as Item makes one, its first unit unit1 and a second unit of sub1
