@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ' Stock and manufacturing faults, each job driven through its screen from Form1's menus (accounts
-' 36xx and 42xx, items I36... and I42..., the company's first store).
+' 36xx and 42xx, items I36... and I42..., the company's first store, stores and items I72...).
 <Collection("program")>
 Public Class StockFaultsTests
     Private ReadOnly program As ProgramFixture
@@ -366,6 +366,83 @@ Public Class StockFaultsTests
                             Raise(d.ListBox12, "OnDoubleClick", EventArgs.Empty)
                         Next
                         Assert.Equal("ملاحظة المجمع", d.TextBox52.Text)
+                    End Sub)
+    End Sub
+
+    ' Stores > Items directory (tree) (Form231), warehouses page: a warehouse renamed to another warehouse's name is
+    ' merged into it once the merge question is answered OK, so one warehouse of that name is left (the check ran by
+    ' the old name: no question came, and two warehouses had the name).
+    <Fact>
+    Public Sub AStoreRenamedToAnotherStoresNameIsMergedIntoIt()
+        Dim f = Company()
+        Dim names = {"I72 مستودع أ", "I72 مستودع ب"}
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                        d.TabControl1.SelectedTab = d.TabPage1
+                        Application.DoEvents()
+                        For Each name In names
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox5.Text = name
+                            d.ToolStripButton2.PerformClick()
+                        Next
+                        Dim row = d.DataGridView6.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Column32").Value) = names(0))
+                        d.DataGridView6.CurrentCell = row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                        Raise(d.DataGridView6, "OnClick", EventArgs.Empty)
+                        d.TextBox5.Text = names(1)
+                        boxes.Texts.Clear()
+                        d.ToolStripButton2.PerformClick()
+                        Assert.Contains(boxes.Texts, Function(t) t.Contains("دمج") OrElse t.Contains("merge"))
+                    End Sub)
+        Assert.Equal({names(1)}, Rows("select * from stores1 where sname like 'I72%'").Select(Function(r) CStr(r("sname"))))
+    End Sub
+
+    ' Stock reports > item price analysis (Form232): an item bought once in the period shows that purchase's price as its
+    ' first, average and last purchase price (average and last were 0 for a single purchase).
+    <Fact>
+    Public Sub ThePriceAnalysisOfAnItemBoughtOnceShowsItsPrice()
+        Dim f = Company()
+        Bought(f, "I72P1", "مقص ب72", 4, "آجل")
+        WithScreens(Sub(boxes)
+                        Dim r = CType(Opened("Form232", Sub() ProgramFixture.ClickMenu(f, "ButtonItem118")), Form232)
+                        Raise(r.Label7, "OnClick", EventArgs.Empty)
+                        r.ListView2.Items.Cast(Of ListViewItem)().Single(Function(x) x.Text = "I72P1").Selected = True
+                        Raise(r.ListView2, "OnDoubleClick", EventArgs.Empty)
+                        r.ToolStripButton1.PerformClick()
+                        Dim row = r.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CStr(x.Cells("Column54").Value) = "I72P1")
+                        Assert.Equal({2.0, 2.0, 2.0}, {"Column9", "Column8", "Column7"}.Select(Function(c) Val(CStr(row.Cells(c).Value))))
+                    End Sub)
+    End Sub
+
+    ' Stores > applications (Form239): an application brought back from the list, then a click on the list's empty space
+    ' (nothing selected), edited and saved keeps the edit (the click emptied the id the save looks for).
+    <Fact>
+    Public Sub AnApplicationEditedAfterAClickBesideTheListKeepsTheEdit()
+        Dim f = Company()
+        WithScreens(Sub()
+                        Dim a = CType(Opened("Form239", Sub() ProgramFixture.ClickMenu(f, "ButtonItem39")), Form239)
+                        a.ToolStripButton1.PerformClick()
+                        a.TextBox35.Text = "تطبيق ب72" : a.TextBox1.Text = "12"
+                        a.ToolStripButton2.PerformClick()
+                        Dim row = a.ListView2.Items.Cast(Of ListViewItem)().Single(Function(x) x.SubItems(1).Text = "تطبيق ب72")
+                        row.Selected = True
+                        Application.DoEvents()
+                        row.Selected = False
+                        Application.DoEvents()
+                        a.TextBox1.Text = "15"
+                        a.ToolStripButton2.PerformClick()
+                    End Sub)
+        Assert.Equal("15", CStr(Rows("select * from libraa24 where taa02 = 'تطبيق ب72'").Single()("taa04")))
+    End Sub
+
+    ' Stores > delivery-app sales (Form240): the payment summary ends with the credit row when fewer than twelve card
+    ' accounts are set (the rows stopped at the first empty card slot).
+    <Fact>
+    Public Sub TheDeliveryAppSalesSummaryHasTheCreditRow()
+        Dim f = Company()
+        WithScreens(Sub()
+                        Dim r = CType(Opened("Form240", Sub() ProgramFixture.ClickMenu(f, "ButtonItem82")), Form240)
+                        r.ToolStripButton1.PerformClick()
+                        Assert.Contains(r.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(x) CStr(x.Cells("Column20").Value) = "آجل")
                     End Sub)
     End Sub
 
