@@ -46,6 +46,10 @@ data_set1 As New DataSet
     ''' added to the top, pl2_183 is set to "82" and added to the left. Both are text read with Val.
     ''' </summary>
     Dim pll_183, pl2_183 As String
+    ''' <summary>
+    ''' While set, insert_record001 and delet_record1 run on this transaction's connection.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
 
     Private Sub ToolStripButton11_Click(sender As Object, _
 e As EventArgs) Handles ToolStripButton11.Click
@@ -385,8 +389,8 @@ e As EventArgs) Handles ToolStripButton2.Click
     End Sub
     ''' <summary>
     ''' Inserts one row into table_name. The table name goes into the SQL text as given, so callers
-    ''' pass only fixed names; only the values are parameters. Errors are shown here and then passed
-    ''' on, so the caller can tell whether the row was written.
+    ''' pass only fixed names; only the values are parameters. Errors are passed on, so the caller
+    ''' can tell whether the row was written; outside sqlTrans they are also shown here.
     ''' </summary>
     Public Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, _
                             ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, _
@@ -407,7 +411,12 @@ e As EventArgs) Handles ToolStripButton2.Click
         New SqlCommand("", oCmd.Connection)
 
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                inscmd.Connection = sqlTrans.Connection
+                inscmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
 
             ' Values are bound by position as @t1 to @t30 and the statement has no column list, so
             ' libraa06 must have exactly 30 columns in this order: taa01 number, taa02 date, taa03
@@ -428,7 +437,7 @@ e As EventArgs) Handles ToolStripButton2.Click
 
             inscmd.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(ex.Message, vbExclamation, "DorroRio - A4209")
+            If sqlTrans Is Nothing Then MsgBox(ex.Message, vbExclamation, "DorroRio - A4209")
             Throw
         Finally
             oCmd.Connection.Close()
@@ -444,30 +453,23 @@ e As EventArgs) Handles ToolStripButton2.Click
         Try
             cn.Open()
             Dim tr As SqlTransaction = cn.BeginTransaction()
+            sqlTrans = tr
             Try
-                Dim delcmd As New SqlCommand("delete from libraa06 where taa01 = @t2 ", cn, tr)
-                delcmd.Parameters.AddWithValue("@t2", CStr(t1))
-                delcmd.ExecuteNonQuery()
+                delet_record1("libraa06", "taa01", t1)
 
-                Dim vals() As String = {CStr(t1), dtt1, ToolStripLabel4.Text, _
+                insert_record001("libraa06", t1, dtt1, ToolStripLabel4.Text, _
                   TextBox1.Text.Trim, ComboBox4.Text.Trim, _
-                  ComboBox1.Text.Trim, ComboBox2.Text.Trim, CStr(Val(TextBox2.Text.Trim)), _
+                  ComboBox1.Text.Trim, ComboBox2.Text.Trim, Val(TextBox2.Text.Trim), _
                   Label6.Text, ComboBox3.Text.Trim, TextBox3.Text.Trim, _
-                  TextBox4.Text.Trim, TextBox5.Text.Trim, CStr(chh1), CStr(chh2), CStr(chh3), ComboBox5.Text.Trim, _
+                  TextBox4.Text.Trim, TextBox5.Text.Trim, chh1, chh2, chh3, ComboBox5.Text.Trim, _
                   "", "", "", "", "", "", "", "", "", _
-                  "", "", "", ""}
-                Dim names(vals.Length - 1) As String
-                Dim inscmd As New SqlCommand("", cn, tr)
-                For i As Integer = 0 To vals.Length - 1
-                    names(i) = "@t" & (i + 1)
-                    inscmd.Parameters.AddWithValue(names(i), If(vals(i), ""))
-                Next
-                inscmd.CommandText = "insert into libraa06 values ( " + String.Join(",", names) + ")"
-                inscmd.ExecuteNonQuery()
+                  "", "", "", "")
                 tr.Commit()
             Catch
                 tr.Rollback()
                 Throw
+            Finally
+                sqlTrans = Nothing
             End Try
             MsgBox("تم تعديل الشيك بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
         Catch ex As Exception
@@ -480,7 +482,8 @@ e As EventArgs) Handles ToolStripButton2.Click
     End Sub
     ''' <summary>
     ''' Deletes every row of table_name whose column t1 equals t2. Table and column names go into
-    ''' the SQL text as given; only the value is a parameter.
+    ''' the SQL text as given; only the value is a parameter. Errors are shown here and not passed
+    ''' on, except inside sqlTrans, where they are passed on without a message.
     ''' </summary>
     Public Sub delet_record1(ByVal table_name As String, _
         ByVal t1 As String, ByVal t2 As String)
@@ -494,10 +497,16 @@ e As EventArgs) Handles ToolStripButton2.Click
         Dim cmddelet1 As New SqlCommand(strsqldelet1, oCmd.Connection)
         cmddelet1.Parameters.AddWithValue("@t2", If(t2, ""))
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                cmddelet1.Connection = sqlTrans.Connection
+                cmddelet1.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             cmddelet1.ExecuteNonQuery()
 
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4210")
         Finally
             oCmd.Connection.Close()
