@@ -1125,20 +1125,8 @@ Partial Public Class Form115
                         data_row34 = data_set34.Tables(0).Rows(kk34)
                         d_price = data_row34("lpay")
                     Else
-                        ' With no earlier sale to this customer, pro6 is used as it stands,
-                        ' whatever the item's pricing mode.
-                        query34 = "select * from treetable1 where mnumber = @t1 or trem10 = @t1 or trem11 = @t1"
-                        data_adapter34 = New SqlClient.SqlDataAdapter(query34, CSUD)
-                        data_adapter34.SelectCommand.Parameters.AddWithValue("@t1", t1)
-                        data_set34 = New DataSet
-                        data_adapter34.Fill(data_set34)
-                        kk34 = data_set34.Tables(0).Rows.Count - 1
-                        If kk34 >= 0 Then
-                            data_row34 = data_set34.Tables(0).Rows(kk34)
-                            d_price = data_row34("pro6")
-                        Else
-                            d_price = 0
-                        End If
+                        ' No earlier sale to this customer: the item's pro6 as it stands, whatever its pricing mode.
+                        d_price = data_row12("pro6")
                     End If
                 End If
                 ' Converts by the exchange rate in TextBox1, e.g. 1500 / 15 = 100. Text that is

@@ -705,6 +705,7 @@ Partial Public Class Form215
 
                         DataGridView1.Rows(kk).Cells("Column11").Value = mb106
                         DataGridView1.Rows(kk).Cells("Column15").Value = Val(data_row2.Item("debt")) + Val(data_row2.Item("bon23"))
+                        iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     End If
 
@@ -720,8 +721,6 @@ Partial Public Class Form215
                     iiz5 = iiz5 + mb105
                     iiz6 = iiz6 + mb106
                     iiz8 = iiz8 + mb107
-
-                    If data_row2.Item("bon22") <> "مرتجع مشتريات بنسبة اساسية" Then iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr
@@ -1243,6 +1242,7 @@ Partial Public Class Form215
 
                         DataGridView1.Rows(kk).Cells("Column11").Value = mb106
                         DataGridView1.Rows(kk).Cells("Column15").Value = Val(data_row2.Item("debt")) + Val(data_row2.Item("bon23"))
+                        iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     End If
 
@@ -1255,8 +1255,6 @@ Partial Public Class Form215
                     iiz5 = iiz5 + mb105
                     iiz6 = iiz6 + mb106
                     iiz8 = iiz8 + mb107
-
-                    If data_row2.Item("bon22") <> "مرتجع مشتريات بنسبة اساسية" Then iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr
@@ -1763,6 +1761,7 @@ Partial Public Class Form215
 
                         DataGridView1.Rows(kk).Cells("Column11").Value = mb106
                         DataGridView1.Rows(kk).Cells("Column15").Value = Val(data_row2.Item("debt")) + Val(data_row2.Item("bon23"))
+                        iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     End If
 
@@ -1775,8 +1774,6 @@ Partial Public Class Form215
                     iiz5 = iiz5 + mb105
                     iiz6 = iiz6 + mb106
                     iiz8 = iiz8 + mb107
-
-                    If data_row2.Item("bon22") <> "مرتجع مشتريات بنسبة اساسية" Then iiz7 += DataGridView1.Rows(kk).Cells("Column15").Value
 
                     Call Sppr(i, kk2)
                     ProgressBar1.Value = ppr

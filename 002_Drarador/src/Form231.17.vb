@@ -75,6 +75,7 @@ Partial Public Class Form231
 
             Me.Focus()
             ProgressBar1.Visible = True
+            Dim seen As New HashSet(Of String)(StringComparer.Ordinal)
             ' This first pass only validates. Every Exit Sub here happens before any row is
             ' inserted, so a bad row stops the import with nothing written.
             For i4 As Integer = 0 To rowcountexcel
@@ -93,16 +94,14 @@ Partial Public Class Form231
                     Exit Sub
                 End If
 
-                For i5 As Integer = 0 To i4 - 1
-                    If Exceldata11.Tables(0).Rows(i5).Item("رمز المادة").ToString.Trim = Exceldatarow11.Item("رمز المادة").ToString.Trim Then
-                        If close_lan = "1" Or close_lan = "3" Then
-                            MsgBox("الرجاء التحقق من رمز المادة لانه مستخدم" & " " & Exceldatarow11.Item("رمز المادة").ToString & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2, vbInformation + vbMsgBoxRight, "تنبيه")
-                        ElseIf close_lan = "2" Then
-                            MsgBox("Please check the Item number for it exists" & " " & Exceldatarow11.Item("رمز المادة").ToString & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2, vbInformation + vbMsgBoxRight, "تنبيه")
-                        End If
-                        Exit Sub
+                If Not seen.Add(Exceldatarow11.Item("رمز المادة").ToString.Trim) Then
+                    If close_lan = "1" Or close_lan = "3" Then
+                        MsgBox("الرجاء التحقق من رمز المادة لانه مستخدم" & " " & Exceldatarow11.Item("رمز المادة").ToString & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2, vbInformation + vbMsgBoxRight, "تنبيه")
+                    ElseIf close_lan = "2" Then
+                        MsgBox("Please check the Item number for it exists" & " " & Exceldatarow11.Item("رمز المادة").ToString & " " & Exceldatarow11.Item("اسم المادة").ToString & " " & "سطر" & " " & i4 + 2, vbInformation + vbMsgBoxRight, "تنبيه")
                     End If
-                Next
+                    Exit Sub
+                End If
 
                 Xegmal = Exceldatarow11.Item("اسم المادة").ToString ' Get Name value from DB directly
 

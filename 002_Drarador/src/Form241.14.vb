@@ -97,7 +97,7 @@ Partial Public Class Form241
             FtotalNew = Val(Label24.Text) - Val(TextBox6.Text.Trim)
             Label34.Text = CDbl(FtotalNew.ToString(countn))
             dooooo = 2
-            TextBox17.Text = CDbl(FtotalNew.ToString(countn))
+            TextBox17.Text = Label34.Text
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5255")
         End Try

@@ -297,9 +297,7 @@ Partial Public Class Form263
 
                                     End If
                                 Next i1
-                                If kk3 > 0 Then
-                                    mow_data1_row = mow_data1_row + kk3
-                                End If
+                                If kk3 >= 0 Then mow_data1_row = mow_data1_row1
                             Else
                                 unt_us = "1"
                                 data_row11 = data_set11.Tables(0).Rows(kk11)
@@ -794,9 +792,7 @@ Partial Public Class Form263
 
                                         End If
                                     Next i1
-                                    If kk3 > 0 Then
-                                        mow_data1_row = mow_data1_row + kk3
-                                    End If
+                                    If kk3 >= 0 Then mow_data1_row = mow_data1_row1
                                 Else
                                     DataGridView1.Rows(mow_data1_row).Cells("Column27").Value = data_row11("trem40")
                                     DataGridView1.Rows(mow_data1_row).Cells("Column1").Value = data_row11("mnumber")
