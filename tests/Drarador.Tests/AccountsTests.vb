@@ -356,10 +356,7 @@ Public Class AccountsTests
         Dim branches = Rows("select * from drarador026")
         Dim listed As List(Of String) = Nothing
         Dim texts As List(Of String) = Nothing
-        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from drarador026", cn)
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        Exec("delete from drarador026", "@n", "")
         Try
             WithScreens(Sub(boxes)
                             Dim u = CType(Opened("Form212", Sub() ProgramFixture.ClickMenu(f, "ButtonItem1303")), Form212)

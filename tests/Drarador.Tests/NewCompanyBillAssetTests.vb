@@ -95,9 +95,10 @@ Public Class NewCompanyBillAssetTests
     ' Types each COLUMN|value into the grid's row, as a user does (the edit's end runs CellEndEdit).
     Private Shared Sub Cells(g As DataGridView, row As Integer, ParamArray values As String())
         For Each c In values
-            g.CurrentCell = g.Rows(row).Cells(c.Split("|"c)(0))
+            Dim p = c.Split("|"c)
+            g.CurrentCell = g.Rows(row).Cells(p(0))
             g.BeginEdit(True)
-            g.EditingControl.Text = c.Split("|"c)(1)
+            g.EditingControl.Text = p(1)
             g.EndEdit()
             Application.DoEvents()
         Next

@@ -227,24 +227,7 @@ Public Class PurchaseStockTests
     Public Sub AnEditedPurchaseInvoiceKeepsTheCostOfItsSecondUnit()
         Dim f = Company()
         Dim acc = Accounts(f)
-        For Each u In {"قطعة ب26", "علبة ب26"}
-            If Rows("select * from unites where uname = '" & u & "'").Count = 0 Then
-                Call New Form194().insert_record001("unites", CStr(Rows("select * from unites").Count + 1), u, u, ProgramFixture.User, "", "", "")
-            End If
-        Next
-        If Rows("select * from treetable1 where mnumber = 'B26U1'").Count = 0 Then
-            WithScreens(Sub()
-                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
-                            d.TabControl1.SelectedTab = d.TabPage3
-                            Application.DoEvents()
-                            d.ToolStripButton1.PerformClick()
-                            d.TextBox19.Text = "B26U1" : d.TextBox18.Text = "علب شراء ب26" : d.TextBox6.Text = "3"
-                            d.ComboBox7.Text = acc(0)
-                            d.ComboBox1.Text = "قطعة ب26" : d.ComboBox3.Text = "علبة ب26" : d.TextBox14.Text = "12"
-                            d.ToolStripButton2.PerformClick()
-                        End Sub)
-        End If
-        Dim item = CStr(Rows("select * from treetable1 where mnumber = 'B26U1'").Single()("mcom"))
+        Dim item = BoxItem(f, acc(0), "B26U1", "علب شراء ب26")
         Dim was = {bas10, bas42}
         bas10 = "0"
         bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
@@ -336,24 +319,7 @@ Public Class PurchaseStockTests
     Public Sub AReturnedBoxKeepsTheCostOfAPiece()
         Dim f = Company()
         Dim acc = Accounts(f)
-        For Each u In {"قطعة ب26", "علبة ب26"}
-            If Rows("select * from unites where uname = '" & u & "'").Count = 0 Then
-                Call New Form194().insert_record001("unites", CStr(Rows("select * from unites").Count + 1), u, u, ProgramFixture.User, "", "", "")
-            End If
-        Next
-        If Rows("select * from treetable1 where mnumber = 'B26U2'").Count = 0 Then
-            WithScreens(Sub()
-                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
-                            d.TabControl1.SelectedTab = d.TabPage3
-                            Application.DoEvents()
-                            d.ToolStripButton1.PerformClick()
-                            d.TextBox19.Text = "B26U2" : d.TextBox18.Text = "علب مرتجع ب26" : d.TextBox6.Text = "3"
-                            d.ComboBox7.Text = acc(0)
-                            d.ComboBox1.Text = "قطعة ب26" : d.ComboBox3.Text = "علبة ب26" : d.TextBox14.Text = "12"
-                            d.ToolStripButton2.PerformClick()
-                        End Sub)
-        End If
-        Dim item = CStr(Rows("select * from treetable1 where mnumber = 'B26U2'").Single()("mcom"))
+        Dim item = BoxItem(f, acc(0), "B26U2", "علب مرتجع ب26")
         Dim was = {bas10, bas42, repaybox, m_rebuy}
         bas10 = "0"
         bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
@@ -454,6 +420,29 @@ Public Class PurchaseStockTests
         Dim found = Rows("select * from treetable1 where mnumber = '" & code & "'")
         Assert.True(found.Count = 1, "item not made: " & said)
         Return CStr(found(0)("mcom"))
+    End Function
+
+    ' An item made in the items directory (Form231) in pieces (قطعة ب26) and boxes of 12 (علبة ب26), its units made
+    ' first (Form194) unless there, its goods-at-end account given; its full name (mcom).
+    Private Function BoxItem(f As Form1, account As String, code As String, name As String) As String
+        For Each u In {"قطعة ب26", "علبة ب26"}
+            If Rows("select * from unites where uname = '" & u & "'").Count = 0 Then
+                Call New Form194().insert_record001("unites", CStr(Rows("select * from unites").Count + 1), u, u, ProgramFixture.User, "", "", "")
+            End If
+        Next
+        If Rows("select * from treetable1 where mnumber = '" & code & "'").Count = 0 Then
+            WithScreens(Sub()
+                            Dim d = CType(Opened("Form231", Sub() ProgramFixture.ClickMenu(f, "ButtonItem119")), Form231)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            d.ToolStripButton1.PerformClick()
+                            d.TextBox19.Text = code : d.TextBox18.Text = name : d.TextBox6.Text = "3"
+                            d.ComboBox7.Text = account
+                            d.ComboBox1.Text = "قطعة ب26" : d.ComboBox3.Text = "علبة ب26" : d.TextBox14.Text = "12"
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Return CStr(Rows("select * from treetable1 where mnumber = '" & code & "'").Single()("mcom"))
     End Function
 
     ' Accounts made in the chart of accounts (Form113): two trading accounts (out and in), a cash box and an

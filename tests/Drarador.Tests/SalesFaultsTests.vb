@@ -276,8 +276,7 @@ Public Class SalesFaultsTests
     ' and Form72 save them).
     <Fact>
     Public Sub ALineAfterABlankRowCountsInForm251sTotal()
-        bas750 = "0" : bas653 = "1" : bas785 = "1"
-        Dim inv = Open("Form251", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Dim inv = Invoice("1", True)
         Line(inv, "B34S", "1")
         Line(inv, "B34S", "2", 2)
         Assert.Equal(Math.Round(30 / 1.15, 2), Math.Round(Val(Ctl(Of Label)(inv, "Label22").Text), 2))
@@ -301,20 +300,7 @@ Public Class SalesFaultsTests
         Item("B34K", "طقم ب34 ب", "B34S", "B34T")
         boxes.Texts.Clear()
         Dim inv = Invoice("0")
-        bas760 = "1"
-        Tool(inv, "ToolStripMenuItem33").PerformClick()
-        Application.DoEvents()
-        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
-        Dim codes = {"B34S", "B34K", "B34S"}
-        picks.Rows.Add(codes.Length)
-        For i = 0 To codes.Length - 1
-            picks.Rows(i).Cells("Column54").Value = codes(i)
-            picks.Rows(i).Cells(0).Value = True
-        Next
-        Ctl(Of Button)(inv, "Button1").PerformClick()
-        Application.DoEvents()
-        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
-        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
+        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Picked(inv, "B34S", "B34K", "B34S"))
     End Sub
 
     ' Bundles (assembled items of the items directory, Form62) picked with an item in the VAT invoice's (Form103)
@@ -327,20 +313,7 @@ Public Class SalesFaultsTests
         Item("B34K", "طقم ب34 ب", "B34S", "B34T")
         boxes.Texts.Clear()
         Dim inv = Invoice("1")
-        bas760 = "1"
-        Tool(inv, "ToolStripMenuItem33").PerformClick()
-        Application.DoEvents()
-        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
-        Dim codes = {"B34J", "B34K", "B34S"}
-        picks.Rows.Add(codes.Length)
-        For i = 0 To codes.Length - 1
-            picks.Rows(i).Cells("Column54").Value = codes(i)
-            picks.Rows(i).Cells(0).Value = True
-        Next
-        Ctl(Of Button)(inv, "Button1").PerformClick()
-        Application.DoEvents()
-        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
-        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
+        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Picked(inv, "B34J", "B34K", "B34S"))
         Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
     End Sub
 
@@ -352,23 +325,8 @@ Public Class SalesFaultsTests
         Item("B34J", "طقم ب34 أ", "B34S")
         Item("B34K", "طقم ب34 ب", "B34S", "B34T")
         boxes.Texts.Clear()
-        bas750 = "0" : bas653 = "1" : bas785 = "1"
-        Dim inv = Open("Form251", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
-        Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
-        bas760 = "1"
-        Tool(inv, "ToolStripMenuItem33").PerformClick()
-        Application.DoEvents()
-        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
-        Dim codes = {"B34J", "B34K", "B34S"}
-        picks.Rows.Add(codes.Length)
-        For i = 0 To codes.Length - 1
-            picks.Rows(i).Cells("Column54").Value = codes(i)
-            picks.Rows(i).Cells(0).Value = True
-        Next
-        Ctl(Of Button)(inv, "Button1").PerformClick()
-        Application.DoEvents()
-        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
-        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Enumerable.Range(0, 5).Select(Function(r) g.Rows(r).Cells("Column1").Value & ""))
+        Dim inv = Invoice("1", True)
+        Assert.Equal({"B34S", "B34S", "B34T", "B34S", ""}, Picked(inv, "B34J", "B34K", "B34S"))
         Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
     End Sub
 
@@ -561,12 +519,31 @@ Public Class SalesFaultsTests
         card.Close()
     End Sub
 
-    ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it).
-    Private Function Invoice(vat As String) As Form
-        bas750 = "0" : bas653 = vat : bas785 = "0"
-        Dim inv = Open(If(vat = "1", "Form103", "Form263"), Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+    ' The sales invoice opened from its menu: Form263, or Form103 with VAT (bas653 "1", as Form10 saves it), or Form251
+    ' of the second VAT layout (bas653 and bas785 "1", as Form10 and Form72 save them).
+    Private Function Invoice(vat As String, Optional form251 As Boolean = False) As Form
+        bas750 = "0" : bas653 = vat : bas785 = If(form251, "1", "0")
+        Dim inv = Open(If(form251, "Form251", If(vat = "1", "Form103", "Form263")), Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
         Assert.True(inv IsNot Nothing AndAlso Not inv.IsDisposed, "the invoice closed: " & String.Join(" // ", boxes.Texts))
         Return inv
+    End Function
+
+    ' The codes ticked in the invoice's multiple pick (ToolStripMenuItem33, the ticked rows of DataGridView2, Button1;
+    ' bas760 "1" lists a bundle's parts): the codes (Column1) of the invoice grid's first five rows.
+    Private Shared Function Picked(inv As Form, ParamArray codes As String()) As String()
+        bas760 = "1"
+        Tool(inv, "ToolStripMenuItem33").PerformClick()
+        Application.DoEvents()
+        Dim picks = Ctl(Of DataGridView)(inv, "DataGridView2")
+        picks.Rows.Add(codes.Length)
+        For i = 0 To codes.Length - 1
+            picks.Rows(i).Cells("Column54").Value = codes(i)
+            picks.Rows(i).Cells(0).Value = True
+        Next
+        Ctl(Of Button)(inv, "Button1").PerformClick()
+        Application.DoEvents()
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        Return Enumerable.Range(0, 5).Select(Function(r) CStr(g.Rows(r).Cells("Column1").Value & "")).ToArray()
     End Function
 
     ' The sales return opened from its menu, its return, discount, transport and cash-box accounts (bas410 to bas413)
