@@ -59,114 +59,112 @@ Partial Public Class Form103
                 If kk89 < 0 Then
                     Exit Sub
                 End If
-                If kk89 >= 0 Then
-                    data_row89 = data_set89.Tables(0).Rows(kk89)
-                    customer1_name = data_row89("bill40")
+                data_row89 = data_set89.Tables(0).Rows(kk89)
+                customer1_name = data_row89("bill40")
 
-                    If data_row89("bill16") = "i18" Then
+                If data_row89("bill16") = "i18" Then
 
-                        ''Delet S_Fixed
-                        If data_row89("bill23") <> "" Then
-                            tbba_04 = Modify_table(data_row89("bill23"))
-                            tbba_04 = Modify_table(tbba_04)
-                            tbba_04 = Modify_table(tbba_04)
-                            Delet_record90(tbba_04, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(tbba_04, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(tbba_04, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                    ''Delet S_Fixed
+                    If data_row89("bill23") <> "" Then
+                        tbba_04 = Modify_table(data_row89("bill23"))
+                        tbba_04 = Modify_table(tbba_04)
+                        tbba_04 = Modify_table(tbba_04)
+                        Delet_record90(tbba_04, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(tbba_04, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(tbba_04, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
 
-                        End If
-
-
-                        ''Delet bnk_tax
-                        If data_row89("bill79") <> "" Then
-                            com_acc = Modify_table(data_row89("bill79"))
-                            com_acc = Modify_table(com_acc)
-                            com_acc = Modify_table(com_acc)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
-                        End If
-                        ''Delet bnk_fixed
-                        If data_row89("bill88") <> "" Then
-                            tt_acc = Modify_table(data_row89("bill88"))
-                            tt_acc = Modify_table(tt_acc)
-                            tt_acc = Modify_table(tt_acc)
-                            Delet_record90(tt_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(tt_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(tt_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
-                        End If
-                        ''Delet My_Cust
-                        If data_row89("bill24") <> "" Then
-                            com_acc = Modify_table(data_row89("bill24"))
-                            com_acc = Modify_table(com_acc)
-                            com_acc = Modify_table(com_acc)
-
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
-                        End If
-                        If data_row89("bill86") <> "" Then
-                            com_acc = Modify_table(data_row89("bill86"))
-                            com_acc = Modify_table(com_acc)
-                            com_acc = Modify_table(com_acc)
-
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
-                        End If
-                        ''Delet paid_my_cust
-                        If data_row89("bill89") <> "" Then
-                            com_acc = Modify_table(data_row89("bill89"))
-                            com_acc = Modify_table(com_acc)
-                            com_acc = Modify_table(com_acc)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                            Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
-                        End If
                     End If
 
-                    m_center = Modify_table(data_row89("m_center"))
-                    m_center = Modify_table(m_center)
-                    m_center = Modify_table(m_center)
-                    acount = Modify_table(data_row89("bill8"))
-                    acount = Modify_table(acount)
-                    acount = Modify_table(acount)
 
-                    acount1 = Modify_table(data_row89("acount"))
-                    acount1 = Modify_table(acount1)
-                    acount1 = Modify_table(acount1)
-                    opp_aco = Modify_table(data_row89("opp_aco"))
-                    opp_aco = Modify_table(opp_aco)
-                    opp_aco = Modify_table(opp_aco)
-
-                    m_discount = Modify_table(data_row89("m_discount"))
-                    m_discount = Modify_table(m_discount)
-                    m_discount = Modify_table(m_discount)
-                    m_tran = Modify_table(data_row89("m_tran"))
-                    m_tran = Modify_table(m_tran)
-                    m_tran = Modify_table(m_tran)
-                    amo4 = Modify_table(data_row89("amo4"))
-                    amo4 = Modify_table(amo4)
-                    amo4 = Modify_table(amo4)
-                    opp_acount = Modify_table(data_row89("bill9"))
-                    opp_acount = Modify_table(opp_acount)
-                    opp_acount = Modify_table(opp_acount)
-                    ACC_VAT = Modify_table(data_row89("bill97"))
-                    ACC_VAT = Modify_table(ACC_VAT)
-                    ACC_VAT = Modify_table(ACC_VAT)
-
-                    ACC_VAT11 = Modify_table(data_row89("bill151"))
-                    ACC_VAT11 = Modify_table(ACC_VAT11)
-                    ACC_VAT11 = Modify_table(ACC_VAT11)
-
-                    If Not ComboBox22.Text = "" Then
-                        Tax_dec1 = Modify_table(ComboBox22.Text)
-                        Tax_dec1 = Modify_table(Tax_dec1)
-                        Tax_dec1 = Modify_table(Tax_dec1)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                    ''Delet bnk_tax
+                    If data_row89("bill79") <> "" Then
+                        com_acc = Modify_table(data_row89("bill79"))
+                        com_acc = Modify_table(com_acc)
+                        com_acc = Modify_table(com_acc)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
                     End If
+                    ''Delet bnk_fixed
+                    If data_row89("bill88") <> "" Then
+                        tt_acc = Modify_table(data_row89("bill88"))
+                        tt_acc = Modify_table(tt_acc)
+                        tt_acc = Modify_table(tt_acc)
+                        Delet_record90(tt_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(tt_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(tt_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                    End If
+                    ''Delet My_Cust
+                    If data_row89("bill24") <> "" Then
+                        com_acc = Modify_table(data_row89("bill24"))
+                        com_acc = Modify_table(com_acc)
+                        com_acc = Modify_table(com_acc)
+
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                    End If
+                    If data_row89("bill86") <> "" Then
+                        com_acc = Modify_table(data_row89("bill86"))
+                        com_acc = Modify_table(com_acc)
+                        com_acc = Modify_table(com_acc)
+
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                    End If
+                    ''Delet paid_my_cust
+                    If data_row89("bill89") <> "" Then
+                        com_acc = Modify_table(data_row89("bill89"))
+                        com_acc = Modify_table(com_acc)
+                        com_acc = Modify_table(com_acc)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                        Delet_record90(com_acc, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
+                    End If
+                End If
+
+                m_center = Modify_table(data_row89("m_center"))
+                m_center = Modify_table(m_center)
+                m_center = Modify_table(m_center)
+                acount = Modify_table(data_row89("bill8"))
+                acount = Modify_table(acount)
+                acount = Modify_table(acount)
+
+                acount1 = Modify_table(data_row89("acount"))
+                acount1 = Modify_table(acount1)
+                acount1 = Modify_table(acount1)
+                opp_aco = Modify_table(data_row89("opp_aco"))
+                opp_aco = Modify_table(opp_aco)
+                opp_aco = Modify_table(opp_aco)
+
+                m_discount = Modify_table(data_row89("m_discount"))
+                m_discount = Modify_table(m_discount)
+                m_discount = Modify_table(m_discount)
+                m_tran = Modify_table(data_row89("m_tran"))
+                m_tran = Modify_table(m_tran)
+                m_tran = Modify_table(m_tran)
+                amo4 = Modify_table(data_row89("amo4"))
+                amo4 = Modify_table(amo4)
+                amo4 = Modify_table(amo4)
+                opp_acount = Modify_table(data_row89("bill9"))
+                opp_acount = Modify_table(opp_acount)
+                opp_acount = Modify_table(opp_acount)
+                ACC_VAT = Modify_table(data_row89("bill97"))
+                ACC_VAT = Modify_table(ACC_VAT)
+                ACC_VAT = Modify_table(ACC_VAT)
+
+                ACC_VAT11 = Modify_table(data_row89("bill151"))
+                ACC_VAT11 = Modify_table(ACC_VAT11)
+                ACC_VAT11 = Modify_table(ACC_VAT11)
+
+                If Not ComboBox22.Text = "" Then
+                    Tax_dec1 = Modify_table(ComboBox22.Text)
+                    Tax_dec1 = Modify_table(Tax_dec1)
+                    Tax_dec1 = Modify_table(Tax_dec1)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", customer1_name)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", customer1_name)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", customer1_name)
                 End If
 
                 Dim raqm2, acu, kind, raqm4 As String

@@ -458,9 +458,7 @@ Partial Public Class Form103
             ' save11 is 1 only while ToolStripButton2_Click runs from here.
             save11 = Val("1")
             ToolStripButton2_Click(sender, e)
-            save11 = "0"
         Catch myerror As Exception
-            save11 = "0"
             ' On failure the entry fields are zeroed, the panel is hidden and the grid is enabled
             ' again.
             TextBox23.Text = ""
@@ -469,6 +467,8 @@ Partial Public Class Form103
             TextBox16.Text = "0"
             Panel2.Visible = False
             DataGridView1.Enabled = True
+        Finally
+            save11 = "0"
         End Try
     End Sub
 

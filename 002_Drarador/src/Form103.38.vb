@@ -19,9 +19,9 @@ Partial Public Class Form103
         Static recalc_busy As Boolean
         If recalc_busy Then Exit Sub
         Try
-            ' CellValueChanged fires again for every cell this handler writes. A dg_doo of 2 stops
-            ' that re-entry. The Finally block always sets it back to 1, including on this early
-            ' exit.
+            ' Other code sets dg_doo to 2 while it writes grid cells, so this handler skips its
+            ' recalculation. The Finally block always sets it back to 1, including on this early
+            ' exit. The cells this handler writes itself are stopped by recalc_busy.
             If dg_doo = 2 Then Exit Sub
             Try
                 If DataGridView1.CurrentCell.ColumnIndex <> 0 Then
@@ -39,7 +39,6 @@ Partial Public Class Form103
             End Try
             ' Only edits in columns 14 and 15 recalculate the line.
             If kk = "14" Or kk = "15" Then
-                dg_doo = 2
                 recalc_busy = True
                 quan11 = DataGridView1.Rows.Item(ron).Cells("Column1").Value
                 coon11 = DataGridView1.Rows.Item(ron).Cells("Column2").Value
@@ -701,56 +700,58 @@ Partial Public Class Form103
 
             ' trea1 values 0 to 9 map to the same ten price levels in the Arabic and English
             ' lists. Any other value leaves ComboBox6 unchanged.
-            If kk22 <> "0" Then
-                ' Without exactly one matching account the price level is left as it was.
-            ElseIf close_lan = "1" Or close_lan = "3" Then
-                If data_row22("trea1") = "0" Then
-                    ComboBox6.Text = "مستهلك"
-                ElseIf data_row22("trea1") = "1" Then
-                    ComboBox6.Text = "مفرق"
-                ElseIf data_row22("trea1") = "2" Then
-                    ComboBox6.Text = "تصدير"
-                ElseIf data_row22("trea1") = "3" Then
-                    ComboBox6.Text = "موزع"
-                ElseIf data_row22("trea1") = "4" Then
-                    ComboBox6.Text = "1/2جملة"
-                ElseIf data_row22("trea1") = "5" Then
-                    ComboBox6.Text = "جملة"
-                ElseIf data_row22("trea1") = "6" Then
-                    ComboBox6.Text = "آخر بيع"
-                ElseIf data_row22("trea1") = "7" Then
-                    ComboBox6.Text = "سعرآخر بيع للزبون"
-                ElseIf data_row22("trea1") = "8" Then
-                    ComboBox6.Text = "السعر الوسطي"
-                ElseIf data_row22("trea1") = "9" Then
-                    ComboBox6.Text = "آخر شراء"
+            ' Without exactly one matching account, the price level, ToolStripComboBox3 and
+            ' TextBox4 are left as they were.
+            If kk22 = "0" Then
+                If close_lan = "1" Or close_lan = "3" Then
+                    If data_row22("trea1") = "0" Then
+                        ComboBox6.Text = "مستهلك"
+                    ElseIf data_row22("trea1") = "1" Then
+                        ComboBox6.Text = "مفرق"
+                    ElseIf data_row22("trea1") = "2" Then
+                        ComboBox6.Text = "تصدير"
+                    ElseIf data_row22("trea1") = "3" Then
+                        ComboBox6.Text = "موزع"
+                    ElseIf data_row22("trea1") = "4" Then
+                        ComboBox6.Text = "1/2جملة"
+                    ElseIf data_row22("trea1") = "5" Then
+                        ComboBox6.Text = "جملة"
+                    ElseIf data_row22("trea1") = "6" Then
+                        ComboBox6.Text = "آخر بيع"
+                    ElseIf data_row22("trea1") = "7" Then
+                        ComboBox6.Text = "سعرآخر بيع للزبون"
+                    ElseIf data_row22("trea1") = "8" Then
+                        ComboBox6.Text = "السعر الوسطي"
+                    ElseIf data_row22("trea1") = "9" Then
+                        ComboBox6.Text = "آخر شراء"
+                    End If
+                ElseIf close_lan = "2" Then
+                    If data_row22("trea1") = "0" Then
+                        ComboBox6.Text = "Customer"
+                    ElseIf data_row22("trea1") = "1" Then
+                        ComboBox6.Text = "Retail"
+                    ElseIf data_row22("trea1") = "2" Then
+                        ComboBox6.Text = "Export"
+                    ElseIf data_row22("trea1") = "3" Then
+                        ComboBox6.Text = "Distributor"
+                    ElseIf data_row22("trea1") = "4" Then
+                        ComboBox6.Text = "Half wholesale"
+                    ElseIf data_row22("trea1") = "5" Then
+                        ComboBox6.Text = "Wholesale"
+                    ElseIf data_row22("trea1") = "6" Then
+                        ComboBox6.Text = "Last sale"
+                    ElseIf data_row22("trea1") = "7" Then
+                        ComboBox6.Text = "Last sale customer"
+                    ElseIf data_row22("trea1") = "8" Then
+                        ComboBox6.Text = "Average price"
+                    ElseIf data_row22("trea1") = "9" Then
+                        ComboBox6.Text = "Last purchase"
+                    End If
                 End If
-            ElseIf close_lan = "2" Then
-                If data_row22("trea1") = "0" Then
-                    ComboBox6.Text = "Customer"
-                ElseIf data_row22("trea1") = "1" Then
-                    ComboBox6.Text = "Retail"
-                ElseIf data_row22("trea1") = "2" Then
-                    ComboBox6.Text = "Export"
-                ElseIf data_row22("trea1") = "3" Then
-                    ComboBox6.Text = "Distributor"
-                ElseIf data_row22("trea1") = "4" Then
-                    ComboBox6.Text = "Half wholesale"
-                ElseIf data_row22("trea1") = "5" Then
-                    ComboBox6.Text = "Wholesale"
-                ElseIf data_row22("trea1") = "6" Then
-                    ComboBox6.Text = "Last sale"
-                ElseIf data_row22("trea1") = "7" Then
-                    ComboBox6.Text = "Last sale customer"
-                ElseIf data_row22("trea1") = "8" Then
-                    ComboBox6.Text = "Average price"
-                ElseIf data_row22("trea1") = "9" Then
-                    ComboBox6.Text = "Last purchase"
-                End If
-            End If
 
-            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22("trea14")
-            If kk22 = "0" Then TextBox4.Text = data_row22("trea17")
+                ToolStripComboBox3.Text = data_row22("trea14")
+                TextBox4.Text = data_row22("trea17")
+            End If
             ListBox2.Visible = False
             ' Moves the cursor on to the next entry field once the customer is filled in.
             TextBox7.Focus()

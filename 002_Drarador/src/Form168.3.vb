@@ -194,33 +194,29 @@ Partial Public Class Form168
     ''' </summary>
     Sub saave()
 
-        Try
-            strSQL2 = "select top 1 * from drarador34 order by taa01 DESC"
-            data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
-            data_set2 = New DataSet()
-            data_adapter2.Fill(data_set2)
-            ' kk2 is -1 when the query returns no rows.
-            kk2 = data_set2.Tables(0).Rows.Count - 1
-            Dim kl As String
-            If kk2 >= 0 Then
-                data_row2 = data_set2.Tables(0).Rows(kk2)
+        strSQL2 = "select top 1 * from drarador34 order by taa01 DESC"
+        data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
+        data_set2 = New DataSet()
+        data_adapter2.Fill(data_set2)
+        ' kk2 is -1 when the query returns no rows.
+        kk2 = data_set2.Tables(0).Rows.Count - 1
+        Dim kl As String
+        If kk2 >= 0 Then
+            data_row2 = data_set2.Tables(0).Rows(kk2)
 
-                kl = Val(data_row2("taa01"))
-                kl = kl + 1
-            Else
-                kl = 1
-            End If
+            kl = Val(data_row2("taa01"))
+            kl = kl + 1
+        Else
+            kl = 1
+        End If
 
-            ' The insert has no column list, so each argument's position is its column: lod_card
-            ' reads argument N back as taaNN (t3 → taa03 → TextBox5). Keep this order in step with
-            ' the table, and keep it matching updatee.
-            insert_record001("drarador34", kl, ToolStripLabel4.Text, TextBox5.Text.Trim(), TextBox11.Text.Trim(), TextBox1.Text.Trim(), TextBox3.Text.Trim(), dtt1, rte2, TextBox2.Text.Trim(), Label71.Text, Label15.Text, Label16.Text, Label18.Text, Label26.Text, TextBox6.Text.Trim(), rch1, rbh1, dtt4, rte3, Val(TextBox10.Text.Trim()), TextBox8.Text.Trim(), TextBox7.Text.Trim(), TextBox9.Text.Trim, Label44.Text, Label22.Text, TextBox12.Text.Trim(), TextBox13.Text.Trim(), ComboBox1.Text, TextBox14.Text.Trim(), Label38.Text, Label34.Text, ComboBox3.Text, Val(TextBox15.Text.Trim()), ComboBox2.Text, save_t, save_d, rte4, "", Label20.Text, Label48.Text, TextBox17.Text.Trim(), Label53.Text, TextBox18.Text.Trim(), TextBox19.Text.Trim(), Val(Label51.Text), "", "", "", "", "")
+        ' The insert has no column list, so each argument's position is its column: lod_card
+        ' reads argument N back as taaNN (t3 → taa03 → TextBox5). Keep this order in step with
+        ' the table, and keep it matching updatee.
+        insert_record001("drarador34", kl, ToolStripLabel4.Text, TextBox5.Text.Trim(), TextBox11.Text.Trim(), TextBox1.Text.Trim(), TextBox3.Text.Trim(), dtt1, rte2, TextBox2.Text.Trim(), Label71.Text, Label15.Text, Label16.Text, Label18.Text, Label26.Text, TextBox6.Text.Trim(), rch1, rbh1, dtt4, rte3, Val(TextBox10.Text.Trim()), TextBox8.Text.Trim(), TextBox7.Text.Trim(), TextBox9.Text.Trim, Label44.Text, Label22.Text, TextBox12.Text.Trim(), TextBox13.Text.Trim(), ComboBox1.Text, TextBox14.Text.Trim(), Label38.Text, Label34.Text, ComboBox3.Text, Val(TextBox15.Text.Trim()), ComboBox2.Text, save_t, save_d, rte4, "", Label20.Text, Label48.Text, TextBox17.Text.Trim(), Label53.Text, TextBox18.Text.Trim(), TextBox19.Text.Trim(), Val(Label51.Text), "", "", "", "", "")
 
-            MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+        MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
-        Catch ex As Exception
-            Throw
-        End Try
     End Sub
     Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String, ByVal t24 As String, ByVal t25 As String, ByVal t26 As String, ByVal t27 As String, ByVal t28 As String, ByVal t29 As String, ByVal t30 As String, ByVal t31 As String, ByVal t32 As String, ByVal t33 As String, ByVal t34 As String, ByVal t35 As String, ByVal t36 As String, ByVal t37 As String, ByVal t38 As String, ByVal t39 As String, ByVal t40 As String, ByVal t41 As String, ByVal t42 As String, ByVal t43 As String, ByVal t44 As String, ByVal t45 As String, ByVal t46 As String, ByVal t47 As String, ByVal t48 As String, ByVal t49 As String, ByVal t50 As String)
 
@@ -254,22 +250,18 @@ Partial Public Class Form168
     ''' shared transaction.
     ''' </summary>
     Sub updatee(ByVal t1 As Integer)
-        Try
-            delet_record1("drarador34", "taa01", t1)
+        delet_record1("drarador34", "taa01", t1)
 
 
-            ' This matches the argument list in saave, except position 38 holds user_name here and
-            ' "" for new reports. save_d/save_t now hold the edit time, not the original creation
-            ' time.
-            insert_record001("drarador34", t1, ToolStripLabel4.Text, TextBox5.Text.Trim(), TextBox11.Text.Trim(), TextBox1.Text.Trim(), TextBox3.Text.Trim(), dtt1, rte2, TextBox2.Text.Trim(), Label71.Text, Label15.Text, Label16.Text, Label18.Text, Label26.Text, TextBox6.Text.Trim(), rch1, rbh1, dtt4, rte3, Val(TextBox10.Text.Trim()), TextBox8.Text.Trim(), TextBox7.Text.Trim(), TextBox9.Text.Trim, Label44.Text, Label22.Text, TextBox12.Text.Trim(), TextBox13.Text.Trim(), ComboBox1.Text, TextBox14.Text.Trim(), Label38.Text, Label34.Text, ComboBox3.Text, Val(TextBox15.Text.Trim()), ComboBox2.Text, save_t, save_d, rte4, user_name, Label20.Text, Label48.Text, TextBox17.Text.Trim(), Label53.Text, TextBox18.Text.Trim(), TextBox19.Text.Trim(), Val(Label51.Text), "", "", "", "", "")
+        ' This matches the argument list in saave, except position 38 holds user_name here and
+        ' "" for new reports. save_d/save_t now hold the edit time, not the original creation
+        ' time.
+        insert_record001("drarador34", t1, ToolStripLabel4.Text, TextBox5.Text.Trim(), TextBox11.Text.Trim(), TextBox1.Text.Trim(), TextBox3.Text.Trim(), dtt1, rte2, TextBox2.Text.Trim(), Label71.Text, Label15.Text, Label16.Text, Label18.Text, Label26.Text, TextBox6.Text.Trim(), rch1, rbh1, dtt4, rte3, Val(TextBox10.Text.Trim()), TextBox8.Text.Trim(), TextBox7.Text.Trim(), TextBox9.Text.Trim, Label44.Text, Label22.Text, TextBox12.Text.Trim(), TextBox13.Text.Trim(), ComboBox1.Text, TextBox14.Text.Trim(), Label38.Text, Label34.Text, ComboBox3.Text, Val(TextBox15.Text.Trim()), ComboBox2.Text, save_t, save_d, rte4, user_name, Label20.Text, Label48.Text, TextBox17.Text.Trim(), Label53.Text, TextBox18.Text.Trim(), TextBox19.Text.Trim(), Val(Label51.Text), "", "", "", "", "")
 
 
-            MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+        MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
 
-        Catch ex As Exception
-            Throw
-        End Try
     End Sub
 
     ''' <summary>

@@ -563,8 +563,6 @@ Partial Public Class Form17
 
             Label33.Text = Val(Label8.Text) + Val(Label27.Text)
             Label34.Text = Val(Label9.Text) + Val(Label21.Text)
-
-            Me.Cursor = Cursors.Default
         Catch MyError As Exception
             MsgBox(MyError.Message, MsgBoxStyle.Exclamation, "DorroRio - A1837")
         Finally

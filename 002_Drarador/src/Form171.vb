@@ -470,42 +470,38 @@ Public Class Form171
     ''' 1 on an empty table. It is worked out again at this point, not taken from the number box.
     ''' </summary>
     Public Sub saave()
-        Try
-            ProgressBar1.Value = 40
-            strSQL2 = "select * from drarador33 order by taa01"
-            data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
-            data_set2 = New DataSet()
-            data_adapter2.Fill(data_set2)
-            kk2 = data_set2.Tables(0).Rows.Count - 1
-            Dim ff As String
-            If kk2 >= 0 Then
-                data_row2 = data_set2.Tables(0).Rows(kk2)
-                ff = Val(data_row2.Item("taa01"))
-                ff = ff + 1
-            Else
-                ff = 1
-            End If
-            ProgressBar1.Value = 50
-            ' Position 29 (taa29, the last editor) is left empty on a new card; updatee fills it
-            ' with user_name.
-            insert_record001("drarador33", ff, ToolStripLabel4.Text, TextBox10.Text.Trim, dtt1, DomainUpDown2.Text.Trim, TextBox1.Text.Trim, TextBox2.Text.Trim, ComboBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox5.Text.Trim, TextBox6.Text.Trim, ComboBox1.Text.Trim, Val(TextBox7.Text.Trim), Val(TextBox8.Text.Trim), rrr1, DomainUpDown1.Text, ComboBox2.Text, "", "", "", "1", TextBox9.Text.Trim, Label16.Text, Label13.Text, ComboBox7.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+        ProgressBar1.Value = 40
+        strSQL2 = "select * from drarador33 order by taa01"
+        data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
+        data_set2 = New DataSet()
+        data_adapter2.Fill(data_set2)
+        kk2 = data_set2.Tables(0).Rows.Count - 1
+        Dim ff As String
+        If kk2 >= 0 Then
+            data_row2 = data_set2.Tables(0).Rows(kk2)
+            ff = Val(data_row2.Item("taa01"))
+            ff = ff + 1
+        Else
+            ff = 1
+        End If
+        ProgressBar1.Value = 50
+        ' Position 29 (taa29, the last editor) is left empty on a new card; updatee fills it
+        ' with user_name.
+        insert_record001("drarador33", ff, ToolStripLabel4.Text, TextBox10.Text.Trim, dtt1, DomainUpDown2.Text.Trim, TextBox1.Text.Trim, TextBox2.Text.Trim, ComboBox6.Text.Trim, TextBox4.Text.Trim, TextBox5.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox5.Text.Trim, TextBox6.Text.Trim, ComboBox1.Text.Trim, Val(TextBox7.Text.Trim), Val(TextBox8.Text.Trim), rrr1, DomainUpDown1.Text, ComboBox2.Text, "", "", "", "1", TextBox9.Text.Trim, Label16.Text, Label13.Text, ComboBox7.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
-            ProgressBar1.Value = 75
-            '************ادخال المعلومات من الداتا جريد فيو
-            For ii111 As Integer = 0 To cr11
-                ' Staff rows reuse the header layout: name in the taa06 slot, mobile in taa09, job
-                ' in taa21 and work site in taa22. lod_card reads them back from those same
-                ' columns, so both places must change together.
-                insert_record001("drarador33", ff, ToolStripLabel4.Text, TextBox10.Text.Trim, dtt1, DomainUpDown2.Text.Trim, DataGridView1.Rows(ii111).Cells("Column2").Value, TextBox2.Text.Trim, ComboBox6.Text.Trim, DataGridView1.Rows(ii111).Cells("Column1").Value, TextBox5.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox5.Text.Trim, TextBox6.Text.Trim, ComboBox1.Text.Trim, Val(TextBox7.Text.Trim), Val(TextBox8.Text.Trim), rrr1, DomainUpDown1.Text, ComboBox2.Text, DataGridView1.Rows(ii111).Cells("Column12").Value, DataGridView1.Rows(ii111).Cells("Column13").Value, "", "2", TextBox9.Text.Trim, Label16.Text, Label13.Text, ComboBox7.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+        ProgressBar1.Value = 75
+        '************ادخال المعلومات من الداتا جريد فيو
+        For ii111 As Integer = 0 To cr11
+            ' Staff rows reuse the header layout: name in the taa06 slot, mobile in taa09, job
+            ' in taa21 and work site in taa22. lod_card reads them back from those same
+            ' columns, so both places must change together.
+            insert_record001("drarador33", ff, ToolStripLabel4.Text, TextBox10.Text.Trim, dtt1, DomainUpDown2.Text.Trim, DataGridView1.Rows(ii111).Cells("Column2").Value, TextBox2.Text.Trim, ComboBox6.Text.Trim, DataGridView1.Rows(ii111).Cells("Column1").Value, TextBox5.Text.Trim, ComboBox3.Text.Trim, ComboBox4.Text.Trim, ComboBox5.Text.Trim, TextBox6.Text.Trim, ComboBox1.Text.Trim, Val(TextBox7.Text.Trim), Val(TextBox8.Text.Trim), rrr1, DomainUpDown1.Text, ComboBox2.Text, DataGridView1.Rows(ii111).Cells("Column12").Value, DataGridView1.Rows(ii111).Cells("Column13").Value, "", "2", TextBox9.Text.Trim, Label16.Text, Label13.Text, ComboBox7.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
-            Next
+        Next
 
 
-            ProgressBar1.Value = 100
-            MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
-        Catch ex As Exception
-            Throw
-        End Try
+        ProgressBar1.Value = 100
+        MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
     End Sub
     Public Sub insert_record001(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, _
                            ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, _

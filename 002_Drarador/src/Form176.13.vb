@@ -61,56 +61,58 @@ Partial Public Class Form176
             ' passed to Prev can use another separator on other regional settings.
             datese22 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             Prev(TextBox2.Text.Trim, datese22, ComboBox3.Text, now_orderz)
-            If kk22 <> "0" Then
-                ' Without exactly one matching account the price level is left as it was.
-            ElseIf close_lan = "1" Or close_lan = "3" Then
-                ' trea1 codes 0 to 9 map to a price-level label. Any other code leaves ComboBox6
-                ' unchanged.
-                If data_row22.Item("trea1") = "0" Then
-                    ComboBox6.Text = "مستهلك"
-                ElseIf data_row22.Item("trea1") = "1" Then
-                    ComboBox6.Text = "مفرق"
-                ElseIf data_row22.Item("trea1") = "2" Then
-                    ComboBox6.Text = "تصدير"
-                ElseIf data_row22.Item("trea1") = "3" Then
-                    ComboBox6.Text = "موزع"
-                ElseIf data_row22.Item("trea1") = "4" Then
-                    ComboBox6.Text = "1/2جملة"
-                ElseIf data_row22.Item("trea1") = "5" Then
-                    ComboBox6.Text = "جملة"
-                ElseIf data_row22.Item("trea1") = "6" Then
-                    ComboBox6.Text = "آخر بيع"
-                ElseIf data_row22.Item("trea1") = "7" Then
-                    ComboBox6.Text = "سعرآخر بيع للزبون"
-                ElseIf data_row22.Item("trea1") = "8" Then
-                    ComboBox6.Text = "السعر الوسطي"
-                ElseIf data_row22.Item("trea1") = "9" Then
-                    ComboBox6.Text = "آخر شراء"
+            ' Without exactly one matching account, the price level and ToolStripComboBox3 are
+            ' left as they were.
+            If kk22 = "0" Then
+                If close_lan = "1" Or close_lan = "3" Then
+                    ' trea1 codes 0 to 9 map to a price-level label. Any other code leaves ComboBox6
+                    ' unchanged.
+                    If data_row22.Item("trea1") = "0" Then
+                        ComboBox6.Text = "مستهلك"
+                    ElseIf data_row22.Item("trea1") = "1" Then
+                        ComboBox6.Text = "مفرق"
+                    ElseIf data_row22.Item("trea1") = "2" Then
+                        ComboBox6.Text = "تصدير"
+                    ElseIf data_row22.Item("trea1") = "3" Then
+                        ComboBox6.Text = "موزع"
+                    ElseIf data_row22.Item("trea1") = "4" Then
+                        ComboBox6.Text = "1/2جملة"
+                    ElseIf data_row22.Item("trea1") = "5" Then
+                        ComboBox6.Text = "جملة"
+                    ElseIf data_row22.Item("trea1") = "6" Then
+                        ComboBox6.Text = "آخر بيع"
+                    ElseIf data_row22.Item("trea1") = "7" Then
+                        ComboBox6.Text = "سعرآخر بيع للزبون"
+                    ElseIf data_row22.Item("trea1") = "8" Then
+                        ComboBox6.Text = "السعر الوسطي"
+                    ElseIf data_row22.Item("trea1") = "9" Then
+                        ComboBox6.Text = "آخر شراء"
+                    End If
+                ElseIf close_lan = "2" Then
+                    If data_row22.Item("trea1") = "0" Then
+                        ComboBox6.Text = "Customer"
+                    ElseIf data_row22.Item("trea1") = "1" Then
+                        ComboBox6.Text = "Retail"
+                    ElseIf data_row22.Item("trea1") = "2" Then
+                        ComboBox6.Text = "Export"
+                    ElseIf data_row22.Item("trea1") = "3" Then
+                        ComboBox6.Text = "Distributor"
+                    ElseIf data_row22.Item("trea1") = "4" Then
+                        ComboBox6.Text = "Half wholesale"
+                    ElseIf data_row22.Item("trea1") = "5" Then
+                        ComboBox6.Text = "Wholesale"
+                    ElseIf data_row22.Item("trea1") = "6" Then
+                        ComboBox6.Text = "Last sale"
+                    ElseIf data_row22.Item("trea1") = "7" Then
+                        ComboBox6.Text = "Last sale customer"
+                    ElseIf data_row22.Item("trea1") = "8" Then
+                        ComboBox6.Text = "Average price"
+                    ElseIf data_row22.Item("trea1") = "9" Then
+                        ComboBox6.Text = "Last purchase"
+                    End If
                 End If
-            ElseIf close_lan = "2" Then
-                If data_row22.Item("trea1") = "0" Then
-                    ComboBox6.Text = "Customer"
-                ElseIf data_row22.Item("trea1") = "1" Then
-                    ComboBox6.Text = "Retail"
-                ElseIf data_row22.Item("trea1") = "2" Then
-                    ComboBox6.Text = "Export"
-                ElseIf data_row22.Item("trea1") = "3" Then
-                    ComboBox6.Text = "Distributor"
-                ElseIf data_row22.Item("trea1") = "4" Then
-                    ComboBox6.Text = "Half wholesale"
-                ElseIf data_row22.Item("trea1") = "5" Then
-                    ComboBox6.Text = "Wholesale"
-                ElseIf data_row22.Item("trea1") = "6" Then
-                    ComboBox6.Text = "Last sale"
-                ElseIf data_row22.Item("trea1") = "7" Then
-                    ComboBox6.Text = "Last sale customer"
-                ElseIf data_row22.Item("trea1") = "8" Then
-                    ComboBox6.Text = "Average price"
-                ElseIf data_row22.Item("trea1") = "9" Then
-                    ComboBox6.Text = "Last purchase"
-                End If
+                ToolStripComboBox3.Text = data_row22.Item("trea14")
             End If
-            If kk22 = "0" Then ToolStripComboBox3.Text = data_row22.Item("trea14")
             ListBox2.Visible = False
             TextBox7.Focus()
         Catch ex As Exception

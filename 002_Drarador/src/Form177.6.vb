@@ -89,25 +89,21 @@ Partial Public Class Form177
     ''' Any other exception is passed on to the caller.
     ''' </summary>
     Function jard_exp(t1 As String, t2 As String)
-        Try
-            query3 = "select * from " & t1 & " where v_end <= @t2"
-            Dim jard_adapter As SqlDataAdapter = New SqlDataAdapter(query3, CSUD)
-            jard_adapter.SelectCommand.Parameters.AddWithValue("@t2", If(t2, ""))
-            Dim jard_set As New DataSet
-            jard_adapter.Fill(jard_set)
-            kk3 = jard_set.Tables(0).Rows.Count - 1
-            Dim s_in, s_out As Decimal
-            s_in = 0
-            s_out = 0
-            For n As Integer = 0 To kk3
-                Dim jard_row As DataRow = jard_set.Tables(0).Rows(n)
-                s_in += If(IsDBNull(jard_row.Item("a_in")), 0D, jard_row.Item("a_in"))
-                s_out += If(IsDBNull(jard_row.Item("a_out")), 0D, jard_row.Item("a_out"))
-            Next n
-            jard_exp = s_in - s_out
-        Catch ex As Exception
-            Throw
-        End Try
+        query3 = "select * from " & t1 & " where v_end <= @t2"
+        Dim jard_adapter As SqlDataAdapter = New SqlDataAdapter(query3, CSUD)
+        jard_adapter.SelectCommand.Parameters.AddWithValue("@t2", If(t2, ""))
+        Dim jard_set As New DataSet
+        jard_adapter.Fill(jard_set)
+        kk3 = jard_set.Tables(0).Rows.Count - 1
+        Dim s_in, s_out As Decimal
+        s_in = 0
+        s_out = 0
+        For n As Integer = 0 To kk3
+            Dim jard_row As DataRow = jard_set.Tables(0).Rows(n)
+            s_in += If(IsDBNull(jard_row.Item("a_in")), 0D, jard_row.Item("a_in"))
+            s_out += If(IsDBNull(jard_row.Item("a_out")), 0D, jard_row.Item("a_out"))
+        Next n
+        jard_exp = s_in - s_out
     End Function
     Private Sub DataGridView1_DataError(sender As Object, e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
         ' Only this exact combined context is suppressed. Every other data error keeps its default

@@ -261,33 +261,29 @@ Public Class Form179
     ''' and the loaded row is kept.
     ''' </summary>
     Public Sub updatee(t1 As Integer)
-        Try
-            ' The rewritten row records the current user_name and the date from the picker, not
-            ' the creator shown in ToolStripLabel4.
-            insert_record001("libraa12", t1, dtt1, user_name, TextBox1.Text.Trim)
-            delet_record1("libraa12", "serial", sertt_lode)
-            ' Accounts in treetable point at a group by its name in trea16, not by its number. A
-            ' rename must therefore move every account still holding the old name, one row at a
-            ' time by serial.
-            If old_num179 <> TextBox1.Text.Trim Then
-                query3 = "select * from treetable where trea16 = @trea16 "
-                data_adapter3 = New SqlDataAdapter(query3, CSUD)
-                data_adapter3.SelectCommand.Parameters.AddWithValue("@trea16", If(old_num179, ""))
-                data_set3 = New DataSet
-                data_adapter3.Fill(data_set3)
-                kk3 = data_set3.Tables(0).Rows.Count - 1
-                For i = 0 To kk3
-                    data_row3 = data_set3.Tables(0).Rows(i)
+        ' The rewritten row records the current user_name and the date from the picker, not
+        ' the creator shown in ToolStripLabel4.
+        insert_record001("libraa12", t1, dtt1, user_name, TextBox1.Text.Trim)
+        delet_record1("libraa12", "serial", sertt_lode)
+        ' Accounts in treetable point at a group by its name in trea16, not by its number. A
+        ' rename must therefore move every account still holding the old name, one row at a
+        ' time by serial.
+        If old_num179 <> TextBox1.Text.Trim Then
+            query3 = "select * from treetable where trea16 = @trea16 "
+            data_adapter3 = New SqlDataAdapter(query3, CSUD)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@trea16", If(old_num179, ""))
+            data_set3 = New DataSet
+            data_adapter3.Fill(data_set3)
+            kk3 = data_set3.Tables(0).Rows.Count - 1
+            For i = 0 To kk3
+                data_row3 = data_set3.Tables(0).Rows(i)
 
-                    update_record1("treetable", TextBox1.Text.Trim, data_row3("serial"))
+                update_record1("treetable", TextBox1.Text.Trim, data_row3("serial"))
 
 
-                Next
-            End If
-            MsgBox("تم تعديل البطاقة بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
-        Catch ex As Exception
-            Throw
-        End Try
+            Next
+        End If
+        MsgBox("تم تعديل البطاقة بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
     End Sub
     Sub update_record1(table_name As String, t1 As String, t2 As String)
         Try

@@ -25,18 +25,9 @@ Partial Public Class Form184
 
             For c = 0 To kk1
                 data_row1 = data_set1.Tables(0).Rows(c)
-                If c = 0 Then
-                    r1_n1 = data_row1("taa02")
-                    ComboBox1.Items.Add(r1_n1)
-                    r1_n2 = r1_n1
-                Else
-                    r1_n1 = data_row1("taa02")
-                    ' A value is skipped when it is already in the list, so each value is listed once.
-                    If Not ComboBox1.Items.Contains(r1_n1) Then
-                        ComboBox1.Items.Add(r1_n1)
-                        r1_n2 = r1_n1
-                    End If
-                End If
+                r1_n1 = data_row1("taa02")
+                ' A value is skipped when it is already in the list, so each value is listed once.
+                If Not ComboBox1.Items.Contains(r1_n1) Then ComboBox1.Items.Add(r1_n1)
 
             Next
 

@@ -161,11 +161,7 @@ Partial Public Class Form184
     Dim taab As Integer
     Dim bba As Integer
     Dim boi As String
-    ''' <summary>
-    ''' Both names are Strings, because in VB.NET the As clause applies to every name in the list,
-    ''' so r1_n1 is not an Object.
-    ''' </summary>
-    Dim r1_n1, r1_n2 As String
+    Dim r1_n1 As String
     ''' <summary>
     ''' Every name in this list is a String and starts as Nothing, so calling a member such as
     ''' Length on one before it is assigned throws NullReferenceException.

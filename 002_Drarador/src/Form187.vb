@@ -181,7 +181,6 @@ Public Class Form187
 
             sqlCN.Open()
             sqlCM.ExecuteNonQuery()
-            sqlCN.Close()
             End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5451")

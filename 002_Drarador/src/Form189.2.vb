@@ -373,8 +373,6 @@ Partial Public Class Form189
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
                 kk1 = data_set1.Tables(0).Rows.Count - 1
-                rtot_b = 0
-                rtot_h = 0 : rtot_t = 0 : rtot_d = 0 : rtot_p = 0 : rVAT1 = 0
                 For i = 0 To kk1
                     data_row1 = data_set1.Tables(0).Rows(i)
                     DataGridView1.Rows.Add()

@@ -1,7 +1,8 @@
 Partial Public Class Form20
     Inherits System.Windows.Forms.Form
 
-    Private i_n1, i_n2, i_n3, i_n4, mtgg As String
+    Private i_n1, i_n2, i_n3, i_n4 As String
+    Private mtgg As String = "-1"
 
     Private Sub Label55_Click(sender As System.Object, e As System.EventArgs) Handles Label55.Click
         Try
@@ -185,7 +186,7 @@ Partial Public Class Form20
             ' the next match.
             For n As Integer = 0 To cr11
 
-                If mtgg Is Nothing OrElse n > mtgg Then
+                If n > mtgg Then
 
                     i_n1 = DataGrid1.Item(n, 0).ToString
                     i_n2 = DataGrid1.Item(n, 1).ToString

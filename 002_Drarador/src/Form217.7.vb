@@ -81,24 +81,20 @@ Partial Public Class Form217
     ''' out 12, it returns 3. Null amounts count as 0; any other error is passed on to chek_date_ex.
     ''' </summary>
     Public Function jard_exp(ByVal t1 As String, ByVal t2 As String) As Object
-        Try
-            query3 = "select * from " & t1 & " where v_end <= @v_end"
-            data_adapter3 = New SqlClient.SqlDataAdapter(query3, CSUD)
-            data_adapter3.SelectCommand.Parameters.AddWithValue("@v_end", If(t2, ""))
-            data_set3 = New DataSet()
-            data_adapter3.Fill(data_set3)
-            kk3 = data_set3.Tables(0).Rows.Count - 1
-            Dim a As Decimal = 0
-            Dim b As Decimal = 0
-            For j As Integer = 0 To kk3
-                data_row3 = data_set3.Tables(0).Rows(j)
-                a = a + If(IsDBNull(data_row3("a_in")), 0D, data_row3("a_in"))
-                b = b + If(IsDBNull(data_row3("a_out")), 0D, data_row3("a_out"))
-            Next
-            jard_exp = a - b
-        Catch ex As Exception
-            Throw
-        End Try
+        query3 = "select * from " & t1 & " where v_end <= @v_end"
+        data_adapter3 = New SqlClient.SqlDataAdapter(query3, CSUD)
+        data_adapter3.SelectCommand.Parameters.AddWithValue("@v_end", If(t2, ""))
+        data_set3 = New DataSet()
+        data_adapter3.Fill(data_set3)
+        kk3 = data_set3.Tables(0).Rows.Count - 1
+        Dim a As Decimal = 0
+        Dim b As Decimal = 0
+        For j As Integer = 0 To kk3
+            data_row3 = data_set3.Tables(0).Rows(j)
+            a = a + If(IsDBNull(data_row3("a_in")), 0D, data_row3("a_in"))
+            b = b + If(IsDBNull(data_row3("a_out")), 0D, data_row3("a_out"))
+        Next
+        jard_exp = a - b
     End Function
 
 #End Region

@@ -347,19 +347,18 @@ Partial Public Class Form231
                                 ut4 = data_row3("taa07")
                                 cnt1 = data_row11("sub1")
                                 cnt2 = data_row11("sub2")
-                            End If
-                            ' The cost is converted into the component's stored unit taa07. If it
-                            ' is unite1, the cost is shown as is. If it is unite2, it is
-                            ' multiplied by sub1, and if unite3, by sub2. For example, a cost of
-                            ' 2.5 with sub1 = 12 gives 30 per second unit. If taa07 matches none
-                            ' of the three, column 4 keeps its blank value.
-                            If kk11 < 0 Then
-                            ElseIf ut4 = ut1 Then
-                                DataGridView2.Item(4, jk).Value = CDbl(f1.ToString(countn))
-                            ElseIf ut4 = ut2 Then
-                                DataGridView2.Item(4, jk).Value = Convert.ToDouble(f1 * cnt1)
-                            ElseIf ut4 = ut3 Then
-                                DataGridView2.Item(4, jk).Value = Convert.ToDouble(f1 * cnt2)
+                                ' The cost is converted into the component's stored unit taa07. If
+                                ' it is unite1, the cost is shown as is. If it is unite2, it is
+                                ' multiplied by sub1, and if unite3, by sub2. For example, a cost of
+                                ' 2.5 with sub1 = 12 gives 30 per second unit. If taa07 matches none
+                                ' of the three, column 4 keeps its blank value.
+                                If ut4 = ut1 Then
+                                    DataGridView2.Item(4, jk).Value = CDbl(f1.ToString(countn))
+                                ElseIf ut4 = ut2 Then
+                                    DataGridView2.Item(4, jk).Value = Convert.ToDouble(f1 * cnt1)
+                                ElseIf ut4 = ut3 Then
+                                    DataGridView2.Item(4, jk).Value = Convert.ToDouble(f1 * cnt2)
+                                End If
                             End If
                             DataGridView2.Item(5, jk).Value = data_row3("taa08")
                             DataGridView2.Item(6, jk).Value = data_row3("taa09")

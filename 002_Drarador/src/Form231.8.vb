@@ -376,24 +376,16 @@ Partial Public Class Form231
                 data_adapter2.Fill(data_set2)
                 kk2 = data_set2.Tables(0).Rows.Count - 1
 
-                Dim tem As String, tem3 As String
+                Dim tem As String
                 ' A row is skipped when ComboBox11 already holds its taa02. ComboBox11 and
                 ' ComboBox12 always gain an item together, so index i in one pairs with index i in
                 ' the other.
                 For row_index As Integer = 0 To kk2
                     data_row2 = data_set2.Tables(0).Rows(row_index)
-                    If row_index = 0 Then
-                        tem = data_row2("taa02")
+                    tem = data_row2("taa02")
+                    If Not ComboBox11.Items.Contains(tem) Then
                         ComboBox11.Items.Add(tem)
                         ComboBox12.Items.Add(data_row2("taa06"))
-                        tem3 = tem
-                    Else
-                        tem = data_row2("taa02")
-                        If Not ComboBox11.Items.Contains(tem) Then
-                            ComboBox11.Items.Add(tem)
-                            ComboBox12.Items.Add(data_row2("taa06"))
-                            tem3 = tem
-                        End If
                     End If
                 Next
 

@@ -48,59 +48,55 @@ Partial Public Class Form233
             ' returns.
             r1_nd = -1
             DataGridView1.Rows.Clear()
-            Try
-                Dim cname As String = If(CheckBox3.Checked, current_item_table(Label26.Text.Trim), "")
-                If CheckBox3.Checked = True AndAlso cname <> "" Then
-                    Dim stemp35, stemp36, stemp37, stemp38, stemp39 As String
-                    ' This cleanup runs before name1, fdate and edate are set further down, so it
-                    ' looks up the table of the item in Label26 and reads the dates from the pickers.
-                    Dim cfdate As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")
-                    Dim cedate As String = Format(DateTimePicker2.Value, "yyyy/MM/dd")
-                    strSQL3 = "select * from " & cname & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
-                    data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
-                    data_set3 = New DataSet()
-                    data_adapter3.Fill(data_set3)
-                    kk3 = data_set3.Tables(0).Rows.Count - 1
-                    For i = 0 To kk3
-                        data_row3 = data_set3.Tables(0).Rows(i)
-                        stemp39 = CType(data_row3("serial"), String)
-                        delet_record1(cname, "serial", stemp39)
-                    Next
-                    strSQL3 = "select * from " & cname & " WHERE bdate >= '" & cfdate & "' and bdate <= '" & cedate & "' order by bdate ASC ,orderz ASC "
-                    data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
-                    data_set3 = New DataSet()
-                    data_adapter3.Fill(data_set3)
-                    kk3 = data_set3.Tables(0).Rows.Count - 1
-                    For i = 0 To kk3
-                        data_row3 = data_set3.Tables(0).Rows(i)
-                        stemp35 = CType(data_row3("bkind"), String)
-                        stemp36 = CType(data_row3("mat11"), String)
-                        stemp37 = Val(data_row3("bnumber"))
-                        stemp38 = CType(data_row3("mat19"), String)
-                        stemp39 = CType(data_row3("serial"), String)
-                        ' A sale row that carries a mat19 value is removed when bill2 has no line
-                        ' with that bill number and bill40. Continue For skips to the next row
-                        ' once it is gone.
-                        If stemp38 <> "" Then
-                            If stemp35 = "مبيع نقدي" Or stemp35 = "مبيع آجل" Or stemp35 = "مبيع بطاقة" Then
-                                strSQL4 = "select * from bill2 where bnumber = @bnumber and bill40 = @bill40"
-                                data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
-                                data_adapter4.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(stemp37))
-                                data_adapter4.SelectCommand.Parameters.AddWithValue("@bill40", stemp38)
-                                data_set4 = New DataSet()
-                                data_adapter4.Fill(data_set4)
-                                kk4 = data_set4.Tables(0).Rows.Count - 1
-                                If kk4 < 0 Then
-                                    delet_record1(cname, "serial", stemp39)
-                                    Continue For
-                                End If
+            Dim cname As String = If(CheckBox3.Checked, current_item_table(Label26.Text.Trim), "")
+            If CheckBox3.Checked = True AndAlso cname <> "" Then
+                Dim stemp35, stemp36, stemp37, stemp38, stemp39 As String
+                ' This cleanup runs before name1, fdate and edate are set further down, so it
+                ' looks up the table of the item in Label26 and reads the dates from the pickers.
+                Dim cfdate As String = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+                Dim cedate As String = Format(DateTimePicker2.Value, "yyyy/MM/dd")
+                strSQL3 = "select * from " & cname & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
+                data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
+                data_set3 = New DataSet()
+                data_adapter3.Fill(data_set3)
+                kk3 = data_set3.Tables(0).Rows.Count - 1
+                For i = 0 To kk3
+                    data_row3 = data_set3.Tables(0).Rows(i)
+                    stemp39 = CType(data_row3("serial"), String)
+                    delet_record1(cname, "serial", stemp39)
+                Next
+                strSQL3 = "select * from " & cname & " WHERE bdate >= '" & cfdate & "' and bdate <= '" & cedate & "' order by bdate ASC ,orderz ASC "
+                data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
+                data_set3 = New DataSet()
+                data_adapter3.Fill(data_set3)
+                kk3 = data_set3.Tables(0).Rows.Count - 1
+                For i = 0 To kk3
+                    data_row3 = data_set3.Tables(0).Rows(i)
+                    stemp35 = CType(data_row3("bkind"), String)
+                    stemp36 = CType(data_row3("mat11"), String)
+                    stemp37 = Val(data_row3("bnumber"))
+                    stemp38 = CType(data_row3("mat19"), String)
+                    stemp39 = CType(data_row3("serial"), String)
+                    ' A sale row that carries a mat19 value is removed when bill2 has no line
+                    ' with that bill number and bill40. Continue For skips to the next row
+                    ' once it is gone.
+                    If stemp38 <> "" Then
+                        If stemp35 = "مبيع نقدي" Or stemp35 = "مبيع آجل" Or stemp35 = "مبيع بطاقة" Then
+                            strSQL4 = "select * from bill2 where bnumber = @bnumber and bill40 = @bill40"
+                            data_adapter4 = New SqlDataAdapter(strSQL4, CSUD)
+                            data_adapter4.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(stemp37))
+                            data_adapter4.SelectCommand.Parameters.AddWithValue("@bill40", stemp38)
+                            data_set4 = New DataSet()
+                            data_adapter4.Fill(data_set4)
+                            kk4 = data_set4.Tables(0).Rows.Count - 1
+                            If kk4 < 0 Then
+                                delet_record1(cname, "serial", stemp39)
+                                Continue For
                             End If
                         End If
-                    Next
-                End If
-            Catch ex As Exception
-                Throw
-            End Try
+                    End If
+                Next
+            End If
             update_mat(Label26.Text)
             Up_date_mat(Label26.Text, 1)
             d = Label26.Text.Trim

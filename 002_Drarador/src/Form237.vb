@@ -301,30 +301,26 @@ Public Class Form237
     ''' holds the old name is given the new one, one row per serial.
     ''' </summary>
     Sub updatee(ByVal t1 As Integer)
-        Try
-            insert_record001("libraa22", t1, dtt1, user_name, TextBox1.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-            delet_record1("libraa22", "serial", sertt_lode)
+        insert_record001("libraa22", t1, dtt1, user_name, TextBox1.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+        delet_record1("libraa22", "serial", sertt_lode)
 
-            If old_num179 <> TextBox1.Text.Trim Then
+        If old_num179 <> TextBox1.Text.Trim Then
 
-                query3 = "select * from treetable1 where trem65 = @trem65 "
-                data_adapter3 = New SqlDataAdapter(query3, CSUD)
-                data_adapter3.SelectCommand.Parameters.AddWithValue("@trem65", If(old_num179, ""))
-                data_set3 = New DataSet
-                data_adapter3.Fill(data_set3)
-                kk3 = data_set3.Tables(0).Rows.Count - 1
+            query3 = "select * from treetable1 where trem65 = @trem65 "
+            data_adapter3 = New SqlDataAdapter(query3, CSUD)
+            data_adapter3.SelectCommand.Parameters.AddWithValue("@trem65", If(old_num179, ""))
+            data_set3 = New DataSet
+            data_adapter3.Fill(data_set3)
+            kk3 = data_set3.Tables(0).Rows.Count - 1
 
-                For n = 0 To kk3
-                    data_row3 = data_set3.Tables(0).Rows(n)
-                    update_record1("treetable1", TextBox1.Text.Trim, data_row3.Item("serial"))
-                Next
+            For n = 0 To kk3
+                data_row3 = data_set3.Tables(0).Rows(n)
+                update_record1("treetable1", TextBox1.Text.Trim, data_row3.Item("serial"))
+            Next
 
-            End If
+        End If
 
-            MsgBox("تم تعديل البطاقة بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
-        Catch ex As Exception
-            Throw
-        End Try
+        MsgBox("تم تعديل البطاقة بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
     End Sub
     Sub update_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         Try

@@ -156,11 +156,9 @@ Public Class Form245
             Dim emp_oldh2 As String = ""
             Dim conSQL As SqlConnection = Nothing
             Dim strms As New MemoryStream
-            ' A picture is always loaded here, since the check at the top returns without one.
-            If PictureBox1.Image IsNot Nothing Then
-                ' Saved as PNG, whatever format the file on disk was.
-                PictureBox1.Image.Save(strms, Imaging.ImageFormat.Png)
-            End If
+            ' A picture is always loaded here, since the check at the top returns without one. It
+            ' is saved as PNG, whatever format the file on disk was.
+            PictureBox1.Image.Save(strms, Imaging.ImageFormat.Png)
             Dim img_data As Byte() = strms.ToArray()
             conSQL = New SqlConnection(CSUD)
             Dim Sqlstr As String = "INSERT INTO drarador_ph02" & " (photo,Path_txt,taa01,taa02,taa03,taa04,taa05,taa06 )" & " VALUES ( @Image,@Path_txt,@taa01,@taa02,@taa03,@taa04,@taa05,@taa06)"
@@ -328,7 +326,6 @@ Public Class Form245
                 oldCtl.Dispose()
                 If oldImg IsNot Nothing Then oldImg.Dispose()
             Next
-            PanelEx2.Controls.Clear()
             pn1 = 1
             Try
                 ' Only Button senders are handled. Any other sender exits here.

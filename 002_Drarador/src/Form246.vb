@@ -147,11 +147,6 @@ Public Class Form246
         Try
             oCmd.Connection.Open()
             cmd.ExecuteNonQuery()
-        Catch ex As Exception
-            ' Errors are shown here and rethrown, so the caller does not report success or close
-            ' the form.
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5350")
-            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -177,9 +172,6 @@ Public Class Form246
         Try
             oCmd.Connection.Open()
             n = cmd.ExecuteNonQuery()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5350")
-            Throw
         Finally
             oCmd.Connection.Close()
         End Try

@@ -50,10 +50,6 @@ Public Class Form247
     ''' writes nothing to the first database.
     ''' </summary>
     Dim ssave_n As String
-    ''' <summary>
-    ''' True when the last insert_record1 call wrote its row.
-    ''' </summary>
-    Dim insert_ok1 As Boolean
 
     ''' <summary>
     ''' Label23 is rebuilt from both boxes, so an edit to either one refreshes it.
@@ -484,15 +480,14 @@ Public Class Form247
                 ' match the table's columns. The mobile goes in through Val, so "0512345678" is
                 ' stored as "512345678", while the update path stores the text as typed. The 27th
                 ' value is tarkhname followed by the number, e.g. "X42".
-                insert_record1("drarador49", ser1, ToolStripComboBox2.Text.Trim, ToolStripLabel3.Text.Trim, "", TextBox2.Text.Trim, ComboBox19.Text, ComboBox1.Text.Trim,
+                If Not insert_record1("drarador49", ser1, ToolStripComboBox2.Text.Trim, ToolStripLabel3.Text.Trim, "", TextBox2.Text.Trim, ComboBox19.Text, ComboBox1.Text.Trim,
                           TextBox1.Text.Trim, TextBox16.Text.Trim, Val(TextBox3.Text.Trim), TextBox4.Text.Trim, TextBox5.Text.Trim, TextBox6.Text.Trim, ComboBox4.Text.Trim,
                           TextBox14.Text.Trim, TextBox13.Text.Trim,
                           TextBox15.Text.Trim, ComboBox5.Text.Trim, ComboBox6.Text.Trim, TextBox10.Text.Trim, TextBox11.Text.Trim, TextBox12.Text.Trim, Label23.Text, Master_acc_code, tarkhname, yr1,
                           "" & tarkhname & ser1,
                           "", "", "", "", "", "", "", "", "", "",
                           "", "", "", "", "", "", "", "", "", "",
-                          "", "", "")
-                If Not insert_ok1 Then Exit Sub
+                          "", "", "") Then Exit Sub
 
                 ' Lets pending UI messages run between the database writes and the reset.
                 Application.DoEvents()
@@ -610,9 +605,9 @@ Public Class Form247
     ''' <summary>
     ''' Inserts exactly 50 values with no column list. The table must take one value per column in
     ''' this order, apart from columns SQL Server fills itself. A mismatch fails and shows the
-    ''' message.
+    ''' message. Returns True when the row was written.
     ''' </summary>
-    Public Sub insert_record1(ByVal table_name As String, ByVal t1 As String,
+    Public Function insert_record1(ByVal table_name As String, ByVal t1 As String,
                                              ByVal t2 As String, ByVal t3 As String,
                                              ByVal t4 As String, ByVal t5 As String,
                                              ByVal t6 As String, ByVal t7 As String,
@@ -624,7 +619,7 @@ Public Class Form247
                                              ByVal t31 As String, ByVal t32 As String, ByVal t33 As String, ByVal t34 As String, ByVal t35 As String, ByVal t36 As String,
                                              ByVal t37 As String, ByVal t38 As String, ByVal t39 As String, ByVal t40 As String,
                                              ByVal t41 As String, ByVal t42 As String, ByVal t43 As String, ByVal t44 As String, ByVal t45 As String, ByVal t46 As String,
-                                             ByVal t47 As String, ByVal t48 As String, ByVal t49 As String, ByVal t50 As String)
+                                             ByVal t47 As String, ByVal t48 As String, ByVal t49 As String, ByVal t50 As String) As Boolean
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         Dim oCmdToExecute As New SqlCommand("", oCmd.Connection)
@@ -643,14 +638,14 @@ Public Class Form247
             Next
             oCmdToExecute.CommandText = "insert into " & table_name & " values ( " & String.Join(",", names) & ")"
             oCmdToExecute.ExecuteNonQuery()
-            insert_ok1 = True
+            Return True
         Catch excpt As Exception
-            insert_ok1 = False
             MsgBox(excpt.Message, 48, "DorroRio - A5362")
+            Return False
         Finally
             oCmd.Connection.Close()
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Same insert as insert_record1, against CSLSD, with errors swallowed without a message.

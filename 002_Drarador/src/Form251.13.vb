@@ -250,6 +250,14 @@ Partial Public Class Form251
             ElseIf t3 = h3 Then
                 uu = t2 * h6
             End If
+            ' A zero or negative factor is replaced by 1 after uu is set, so the divisions back
+            ' into the chosen unit below cannot fail.
+            If h5 <= 0 Then
+                h5 = "1"
+            End If
+            If h6 <= 0 Then
+                h6 = "1"
+            End If
             ss = ss00 - uu
             ss = CDbl(ss.ToString(countn))
             Dim ddc As Decimal = ss0 - uu
@@ -270,11 +278,7 @@ Partial Public Class Form251
                         es = ss * 1
                         ee1 = ddc * 1
                     ElseIf t3 = h2 Then
-                        ' A zero or negative factor is replaced by 1 so the division back into the
-                        ' chosen unit cannot fail. With sub1 = 12, ss = -6 shows as -0.5.
-                        If h5 <= 0 Then
-                            h5 = "1"
-                        End If
+                        ' With sub1 = 12, ss = -6 shows as -0.5.
                         ee1 = sq0 / h5
                         es = ss / h5
                         eps3 = ss0 / h5
@@ -282,9 +286,6 @@ Partial Public Class Form251
                         es = ss / h5
                         ee1 = ddc / h5
                     ElseIf t3 = h3 Then
-                        If h6 <= 0 Then
-                            h6 = "1"
-                        End If
                         ee1 = sq0 / h6
                         es = ss / h6
                         eps3 = ss0 / h6
@@ -367,9 +368,6 @@ Partial Public Class Form251
                     es = ss * 1
                     tt = ss00 * 1
                 ElseIf t3 = h2 Then
-                    If h5 <= 0 Then
-                        h5 = "1"
-                    End If
                     es = ss / h5
                     eps1 = ul / h5
                     eps2 = ll / h5
@@ -381,9 +379,6 @@ Partial Public Class Form251
                     es = ss / h5
                     tt = ss00 / h5
                 ElseIf t3 = h3 Then
-                    If h6 <= 0 Then
-                        h6 = "1"
-                    End If
                     es = ss / h6
                     eps1 = ul / h6
                     eps2 = ll / h6

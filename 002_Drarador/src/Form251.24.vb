@@ -48,76 +48,74 @@ Partial Public Class Form251
                 If kk89 < 0 Then
                     Exit Sub
                 End If
-                If kk89 >= 0 Then
-                    ' Header fields are read from the last line row. After the loop,
-                    ' data_row89 points at that same row again, which the bill144 and bill145
-                    ' steps rely on.
-                    data_row89 = data_set89.Tables(0).Rows(kk89)
-                    ' Every ledger delete also filters on this bill40 value, so rows of the
-                    ' same number with another bill40 are kept.
-                    tb_middl = data_row89("bill40")
-                    ' The extra accounts in bill23, bill79, bill88, bill24, bill86 and bill89
-                    ' are cleared only when bill16 is "i18".
-                    If data_row89("bill16") = "i18" Then
-                        If data_row89("bill23") <> "" Then
-                            ' Each delete runs once for each acunt7 value "i1", "i2" and
-                            ' "i18", and matches only rows whose acunt15 is empty. Rows with
-                            ' any other acunt7 value stay.
-                            tb_06 = Modify_table(data_row89("bill23")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                        End If
-                        If data_row89("bill79") <> "" Then
-                            tb_05 = Modify_table(data_row89("bill79")) : tb_05 = Modify_table(tb_05) : tb_05 = Modify_table(tb_05)
-                            Delet_record90(tb_05, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_05, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_05, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                        End If
-                        If data_row89("bill88") <> "" Then
-                            tb_06 = Modify_table(data_row89("bill88")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                        End If
-
-                        If data_row89("bill24") <> "" Then
-                            tb_06 = Modify_table(data_row89("bill24")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                        End If
-                        If data_row89("bill86") <> "" Then
-                            tb_06 = Modify_table(data_row89("bill86")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                        End If
-                        If data_row89("bill89") <> "" Then
-                            tb_06 = Modify_table(data_row89("bill89")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                            Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
-                        End If
+                ' Header fields are read from the last line row. After the loop,
+                ' data_row89 points at that same row again, which the bill144 and bill145
+                ' steps rely on.
+                data_row89 = data_set89.Tables(0).Rows(kk89)
+                ' Every ledger delete also filters on this bill40 value, so rows of the
+                ' same number with another bill40 are kept.
+                tb_middl = data_row89("bill40")
+                ' The extra accounts in bill23, bill79, bill88, bill24, bill86 and bill89
+                ' are cleared only when bill16 is "i18".
+                If data_row89("bill16") = "i18" Then
+                    If data_row89("bill23") <> "" Then
+                        ' Each delete runs once for each acunt7 value "i1", "i2" and
+                        ' "i18", and matches only rows whose acunt15 is empty. Rows with
+                        ' any other acunt7 value stay.
+                        tb_06 = Modify_table(data_row89("bill23")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
                     End If
-                    tb_06 = Modify_table(data_row89("m_center")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
-                    tb_03 = Modify_table(data_row89("bill8")) : tb_03 = Modify_table(tb_03) : tb_03 = Modify_table(tb_03) 'حساب العملاء
-                    tb_04 = Modify_table(data_row89("acount")) : tb_04 = Modify_table(tb_04) : tb_04 = Modify_table(tb_04) 'حساب  الاصناف
-                    tb_05 = Modify_table(data_row89("opp_aco")) : tb_05 = Modify_table(tb_05) : tb_05 = Modify_table(tb_05) 'حساب  الاسترجاع
-                    tb_10 = Modify_table(data_row89("m_discount")) : tb_10 = Modify_table(tb_10) : tb_10 = Modify_table(tb_10) 'حساب  خصم المكتسب
-                    tb_tran = Modify_table(data_row89("m_tran")) : tb_tran = Modify_table(tb_tran) : tb_tran = Modify_table(tb_tran) 'حساب  نقل تكلفة
-                    tbba_06 = Modify_table(data_row89("amo4")) : tbba_06 = Modify_table(tbba_06) : tbba_06 = Modify_table(tbba_06) 'حساب اقل من التكلفة
-
-                    tb_02 = Modify_table(data_row89("bill9")) : tb_02 = Modify_table(tb_02) : tb_02 = Modify_table(tb_02) 'حساب المحلات
-                    ACC_VAT = Modify_table(data_row89("bill97")) : ACC_VAT = Modify_table(ACC_VAT) : ACC_VAT = Modify_table(ACC_VAT) 'حساب الضريبة
-                    ' This tax ledger comes from the combo box on the form, not from the
-                    ' stored row. When the box is empty, that ledger is left untouched.
-                    If ComboBox22.Text <> "" Then
-                        Tax_dec1 = Modify_table(ComboBox22.Text) : Tax_dec1 = Modify_table(Tax_dec1) : Tax_dec1 = Modify_table(Tax_dec1)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                    If data_row89("bill79") <> "" Then
+                        tb_05 = Modify_table(data_row89("bill79")) : tb_05 = Modify_table(tb_05) : tb_05 = Modify_table(tb_05)
+                        Delet_record90(tb_05, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_05, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_05, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
                     End If
+                    If data_row89("bill88") <> "" Then
+                        tb_06 = Modify_table(data_row89("bill88")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                    End If
+
+                    If data_row89("bill24") <> "" Then
+                        tb_06 = Modify_table(data_row89("bill24")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                    End If
+                    If data_row89("bill86") <> "" Then
+                        tb_06 = Modify_table(data_row89("bill86")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                    End If
+                    If data_row89("bill89") <> "" Then
+                        tb_06 = Modify_table(data_row89("bill89")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                        Delet_record90(tb_06, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
+                    End If
+                End If
+                tb_06 = Modify_table(data_row89("m_center")) : tb_06 = Modify_table(tb_06) : tb_06 = Modify_table(tb_06)
+                tb_03 = Modify_table(data_row89("bill8")) : tb_03 = Modify_table(tb_03) : tb_03 = Modify_table(tb_03) 'حساب العملاء
+                tb_04 = Modify_table(data_row89("acount")) : tb_04 = Modify_table(tb_04) : tb_04 = Modify_table(tb_04) 'حساب  الاصناف
+                tb_05 = Modify_table(data_row89("opp_aco")) : tb_05 = Modify_table(tb_05) : tb_05 = Modify_table(tb_05) 'حساب  الاسترجاع
+                tb_10 = Modify_table(data_row89("m_discount")) : tb_10 = Modify_table(tb_10) : tb_10 = Modify_table(tb_10) 'حساب  خصم المكتسب
+                tb_tran = Modify_table(data_row89("m_tran")) : tb_tran = Modify_table(tb_tran) : tb_tran = Modify_table(tb_tran) 'حساب  نقل تكلفة
+                tbba_06 = Modify_table(data_row89("amo4")) : tbba_06 = Modify_table(tbba_06) : tbba_06 = Modify_table(tbba_06) 'حساب اقل من التكلفة
+
+                tb_02 = Modify_table(data_row89("bill9")) : tb_02 = Modify_table(tb_02) : tb_02 = Modify_table(tb_02) 'حساب المحلات
+                ACC_VAT = Modify_table(data_row89("bill97")) : ACC_VAT = Modify_table(ACC_VAT) : ACC_VAT = Modify_table(ACC_VAT) 'حساب الضريبة
+                ' This tax ledger comes from the combo box on the form, not from the
+                ' stored row. When the box is empty, that ledger is left untouched.
+                If ComboBox22.Text <> "" Then
+                    Tax_dec1 = Modify_table(ComboBox22.Text) : Tax_dec1 = Modify_table(Tax_dec1) : Tax_dec1 = Modify_table(Tax_dec1)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", tb_middl)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", tb_middl)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", tb_middl)
                 End If
                 For ty = "0" To kk89
                     data_row89 = data_set89.Tables(0).Rows(ty)

@@ -367,9 +367,7 @@ Partial Public Class Form251
             ' reached from the menu runs with it unchanged.
             save11 = "1"
             ToolStripButton2_Click(sender, e)
-            save11 = "0"
         Catch ex As Exception
-            save11 = "0"
             ' On a failed save, the payment fields reset to zero and the panel closes so the grid
             ' is usable again.
             TextBox23.Text = ""
@@ -379,6 +377,8 @@ Partial Public Class Form251
             Panel2.Visible = False
             DataGridView1.Enabled = True
 
+        Finally
+            save11 = "0"
         End Try
     End Sub
 

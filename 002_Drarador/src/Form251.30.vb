@@ -586,8 +586,7 @@ Partial Public Class Form251
                 ComboBox22.Visible = False
             End If
             ' ComboBox22 is assigned again here after the block above, so bas753 ends up in it
-            ' whichever branch ran. TextBox46 gets bas752 again only when bas750 is "1".
-            If bas750 = "1" Then TextBox46.Text = bas752
+            ' whichever branch ran.
             Label61.Text = 0
             Label34.Text = 0
             ComboBox22.Text = bas753

@@ -305,6 +305,8 @@ Partial Public Class Form251
                         now_branch = ""
 
                         Cler_datagrid()
+                        Label72.Text = ""
+                        Label69.Text = ""
                     ElseIf kk15 >= 0 Then
                         data_row15 = data_set15.Tables(0).Rows(kk15)
                         ToolStripLabel5.Visible = False
@@ -837,17 +839,10 @@ Partial Public Class Form251
                             DataGridView1.Rows(i).Cells("Column67").Value = data_row15("bill141")
 
                         Next
-                    End If
-
-                    ' After the loop, data_row15 is the last line row visited, which is the same
-                    ' row the header fields came from. A number with no rows has no such row, so
-                    ' the two labels are cleared instead.
-                    If kk15 >= 0 Then
+                        ' After the loop, data_row15 is the last line row visited, which is the
+                        ' same row the header fields came from.
                         Label72.Text = data_row15("bill142")
                         Label69.Text = data_row15("bill143")
-                    Else
-                        Label72.Text = ""
-                        Label69.Text = ""
                     End If
 
 

@@ -491,12 +491,8 @@ Partial Public Class Form251
 
                     End With
 
-
-                End If
-
-                ' After a stored invoice is loaded, data_row15 is the last item row again, the
-                ' same row the header came from. The blank new invoice keeps its own values.
-                If kk15 >= 0 Then
+                    ' After a stored invoice is loaded, data_row15 is the last item row again,
+                    ' the same row the header came from. The blank new invoice keeps its own values.
                     Label22.Text = data_row15.Item("bill1")
                     TextBox40.Text = data_row15.Item("bill3")
                 End If

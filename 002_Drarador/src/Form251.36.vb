@@ -36,7 +36,6 @@ Partial Public Class Form251
             If sp12 = "14" Or sp12 = "15" Then
                 ' Raised before writing the row so the cell writes below skip the recalculation
                 ' instead of re-entering it.
-                dg_doo = 2
                 recalc_busy = True
                 it3 = DataGridView1.Rows(ron).Cells("Column1").Value
                 sp3 = DataGridView1.Rows(ron).Cells("Column2").Value
@@ -91,9 +90,7 @@ Partial Public Class Form251
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4617")
         Finally
             ' Runs on every exit, including the early Exit Sub and any exception, so dg_doo is
-            ' always back to 1 when this handler returns. recalc_busy stops the calls raised by
-            ' the writes above before their Finally, which would set dg_doo back to 1 for the
-            ' next write.
+            ' always back to 1 when this handler returns.
             dg_doo = 1
             recalc_busy = False
         End Try

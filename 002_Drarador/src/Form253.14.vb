@@ -234,6 +234,11 @@ Partial Public Class form253
                         somca = t2 * sub22
                     End If
 
+                    ' A zero or negative factor is replaced by 1 so the divisions below cannot
+                    ' divide by zero.
+                    If sub11 <= 0 Then sub11 = "1"
+                    If sub22 <= 0 Then sub22 = "1"
+
                     ' total1 is what the chosen store would hold after the request. t7 is the same
                     ' for the overall stock in trem34.
                     total1 = mnow1 - somca
@@ -257,10 +262,6 @@ Partial Public Class form253
                                 tml = t7 * 1
 
                             ElseIf t3 = u2 Then
-                                ' A zero or negative factor is replaced by 1 so the divisions
-                                ' below cannot divide by zero.
-                                If sub11 <= 0 Then sub11 = "1"
-
                                 mll = lowl / sub11
                                 mu = total1 / sub11
                                 t8st = t7st / sub11
@@ -269,8 +270,6 @@ Partial Public Class form253
                                 tml = t7 / sub11
 
                             ElseIf t3 = u3 Then
-                                If sub22 <= 0 Then sub22 = "1"
-
                                 mll = lowl / sub22
                                 mu = total1 / sub22
                                 t8st = t7st / sub22
@@ -359,7 +358,6 @@ Partial Public Class form253
                             mu = total1 * 1
                             idtop1 = mnow1 * 1
                         ElseIf t3 = u2 Then
-                            If sub11 <= 0 Then sub11 = "1"
                             mu = total1 / sub11
                             upl = ul / sub11
                             kh = ll / sub11
@@ -372,7 +370,6 @@ Partial Public Class form253
                             mu = total1 / sub11
                             idtop1 = mnow1 / sub11
                         ElseIf t3 = u3 Then
-                            If sub22 <= 0 Then sub22 = "1"
                             mu = total1 / sub22
                             upl = ul / sub22
                             kh = ll / sub22

@@ -357,9 +357,7 @@ Partial Public Class form253
             save11 = "1"
             ' save11 is "1" only while ToolStripButton2_Click runs from this button.
             ToolStripButton2_Click(sender, e)
-            save11 = "0"
         Catch ex As Exception
-            save11 = "0"
             ' On failure, the inputs of TextBox16_TextChanged are set to zero, Panel2 is hidden
             ' and the grid is enabled again.
             TextBox23.Text = ""
@@ -368,6 +366,8 @@ Partial Public Class form253
             TextBox16.Text = "0"
             Panel2.Visible = False
             DataGridView1.Enabled = True
+        Finally
+            save11 = "0"
         End Try
     End Sub
 

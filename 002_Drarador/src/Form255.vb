@@ -8,7 +8,7 @@ Imports System.Drawing.Printing
 ''' </summary>
 Public Class Form255
     Dim mnuColoring As New MenuColoring
-    Dim PrintDoc As New Printing.PrintDocument
+    Private WithEvents PrintDoc As New Printing.PrintDocument
     Dim pd_PrintDialog As New PrintDialog
     Dim data_adapter5 As SqlDataAdapter
     Dim data_adapter4 As SqlDataAdapter
@@ -375,15 +375,11 @@ Public Class Form255
                 pd_PrintDialog.PrinterSettings.Copies = DomainUpDown1.Value
                 PrintDoc.PrinterSettings.PrinterName = TextBox8.Text.Trim
                 PrintDoc.PrinterSettings.Copies = DomainUpDown1.Value
-                RemoveHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
-                AddHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
                 PrintDoc.Print()
             Else
                 PrintDoc.PrinterSettings.PrinterName = pd_PrintDialog.PrinterSettings.PrinterName
                 ' The copies set above reach the job through this assignment.
                 PrintDoc.PrinterSettings = pd_PrintDialog.PrinterSettings
-                RemoveHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
-                AddHandler PrintDoc.PrintPage, AddressOf PrintDocHandler
                 PrintDoc.Print()
             End If
 
@@ -393,7 +389,7 @@ Public Class Form255
         End Try
     End Sub
 
-    Private Sub PrintDocHandler(sender As Object, ev As Printing.PrintPageEventArgs)
+    Private Sub PrintDocHandler(sender As Object, ev As Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
         Try
             ' Val returns 0 for blank or non-numeric text, so an empty box places the item at the
             ' page edge.

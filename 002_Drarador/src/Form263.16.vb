@@ -218,6 +218,14 @@ Partial Public Class Form263
             ElseIf t3 = unite3 Then
                 prod6 = t2 * r12
             End If
+            ' A zero or negative factor is replaced by 1 before dividing, so the row then shows
+            ' first-unit figures instead of failing.
+            If sman12 <= 0 Then
+                sman12 = "1"
+            End If
+            If r12 <= 0 Then
+                r12 = "1"
+            End If
 
             ' Balance left after use. For example, 100 in store minus 60 used gives bal = 40.
             bal = bal1 - prod6
@@ -235,11 +243,6 @@ Partial Public Class Form263
                         amt1 = bal * 1
                         amt4 = amt6 * 1
                     ElseIf t3 = unite2 Then
-                        ' A zero or negative factor is replaced by 1 before dividing, so the row
-                        ' then shows first-unit figures instead of failing.
-                        If sman12 <= 0 Then
-                            sman12 = "1"
-                        End If
                         item1 = itemm / sman12
                         amt1 = bal / sman12
                         amt3 = amt6 / sman12
@@ -247,9 +250,6 @@ Partial Public Class Form263
                         amt1 = bal / sman12
                         amt4 = amt6 / sman12
                     ElseIf t3 = unite3 Then
-                        If r12 <= 0 Then
-                            r12 = "1"
-                        End If
                         item1 = itemm / r12
                         amt1 = bal / r12
                         amt3 = amt6 / r12
@@ -332,9 +332,6 @@ Partial Public Class Form263
                     amt1 = bal * 1
                     amt5 = bal1 * 1
                 ElseIf t3 = unite2 Then
-                    If sman12 <= 0 Then
-                        sman12 = "1"
-                    End If
                     amt1 = bal / sman12
                     amt2 = ul / sman12
                     amt3 = ll / sman12
@@ -347,9 +344,6 @@ Partial Public Class Form263
                     amt1 = bal / sman12
                     amt5 = bal1 / sman12
                 ElseIf t3 = unite3 Then
-                    If r12 <= 0 Then
-                        r12 = "1"
-                    End If
                     amt1 = bal / r12
                     amt2 = ul / r12
                     amt3 = ll / r12

@@ -56,92 +56,90 @@ Partial Public Class Form263
                 If kk89 < 0 Then
                     Exit Sub
                 End If
-                If kk89 >= 0 Then
-                    ' Header codes are taken from the last row of the invoice, so every line row
-                    ' is expected to carry the same header values.
-                    data_row89 = data_set89.Tables(0).Rows(kk89)
-                    ' bill40 is passed as the last key of almost every deletion below, so only
-                    ' rows carrying this invoice's bill40 value are removed.
-                    bnumber34 = data_row89("bill40")
+                ' Header codes are taken from the last row of the invoice, so every line row
+                ' is expected to carry the same header values.
+                data_row89 = data_set89.Tables(0).Rows(kk89)
+                ' bill40 is passed as the last key of almost every deletion below, so only
+                ' rows carrying this invoice's bill40 value are removed.
+                bnumber34 = data_row89("bill40")
 
-                    ' The six extra accounts are cleared only for invoices whose kind is i18.
-                    If data_row89("bill16") = "i18" Then
-                        If data_row89("bill23") <> "" Then
+                ' The six extra accounts are cleared only for invoices whose kind is i18.
+                If data_row89("bill16") = "i18" Then
+                    If data_row89("bill23") <> "" Then
 
-                            ' Every account code in this method passes through Modify_table three
-                            ' times before it is used as a table name.
-                            bnumber = Modify_table(data_row89("bill23"))
-                            bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                            ' Each account is cleared under all three kinds i1, i2 and i18 for
-                            ' this invoice number.
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                        ' Every account code in this method passes through Modify_table three
+                        ' times before it is used as a table name.
+                        bnumber = Modify_table(data_row89("bill23"))
+                        bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                        ' Each account is cleared under all three kinds i1, i2 and i18 for
+                        ' this invoice number.
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
-                        End If
-                        If data_row89("bill79") <> "" Then
+                    End If
+                    If data_row89("bill79") <> "" Then
 
-                            bnumber = Modify_table(data_row89("bill79"))
-                            bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                        bnumber = Modify_table(data_row89("bill79"))
+                        bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
-                        End If
-                        If data_row89("bill88") <> "" Then
+                    End If
+                    If data_row89("bill88") <> "" Then
 
-                            bnumber = Modify_table(data_row89("bill88"))
-                            bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                        bnumber = Modify_table(data_row89("bill88"))
+                        bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
-                        End If
-                        If data_row89("bill24") <> "" Then
+                    End If
+                    If data_row89("bill24") <> "" Then
 
-                            bnumber = Modify_table(data_row89("bill24"))
-                            bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                        bnumber = Modify_table(data_row89("bill24"))
+                        bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
-                        End If
-                        If data_row89("bill86") <> "" Then
+                    End If
+                    If data_row89("bill86") <> "" Then
 
-                            bnumber = Modify_table(data_row89("bill86"))
-                            bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
+                        bnumber = Modify_table(data_row89("bill86"))
+                        bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
-                        End If
-                        If data_row89("bill89") <> "" Then
+                    End If
+                    If data_row89("bill89") <> "" Then
 
-                            bnumber = Modify_table(data_row89("bill89"))
-                            bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
-                            Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
-
-                        End If
+                        bnumber = Modify_table(data_row89("bill89"))
+                        bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", bnumber34)
+                        Delet_record90(bnumber, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", bnumber34)
 
                     End If
 
-                    bnumber35 = Modify_table(data_row89("m_center")) : bnumber35 = Modify_table(bnumber35) : bnumber35 = Modify_table(bnumber35)
-                    bnumber = Modify_table(data_row89("bill8")) : bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
-                    bnumber39 = Modify_table(data_row89("acount")) : bnumber39 = Modify_table(bnumber39) : bnumber39 = Modify_table(bnumber39)
-                    bnumber43 = Modify_table(data_row89("opp_aco")) : bnumber43 = Modify_table(bnumber43) : bnumber43 = Modify_table(bnumber43)
-                    bnumber41 = Modify_table(data_row89("m_discount")) : bnumber41 = Modify_table(bnumber41) : bnumber41 = Modify_table(bnumber41)
-                    bnumber51 = Modify_table(data_row89("m_tran")) : bnumber51 = Modify_table(bnumber51) : bnumber51 = Modify_table(bnumber51)
-                    amo4 = Modify_table(data_row89("amo4")) : amo4 = Modify_table(amo4) : amo4 = Modify_table(amo4)
-                    bnumber20 = Modify_table(data_row89("bill9")) : bnumber20 = Modify_table(bnumber20) : bnumber20 = Modify_table(bnumber20)
-                    ACC_VAT = Modify_table(data_row89("bill97")) : ACC_VAT = Modify_table(ACC_VAT) : ACC_VAT = Modify_table(ACC_VAT)
-                    ACC_VAT11 = Modify_table(data_row89("bill151")) : ACC_VAT11 = Modify_table(ACC_VAT11) : ACC_VAT11 = Modify_table(ACC_VAT11)
-                    ' The goods-delivery account of a delivery order: bill43, else bas249, as the edit clears it.
-                    bnumber44 = data_row89("bill43")
-                    If bnumber44 = "" Then bnumber44 = bas249
-                    bnumber44 = Modify_table(bnumber44) : bnumber44 = Modify_table(bnumber44) : bnumber44 = Modify_table(bnumber44)
                 End If
+
+                bnumber35 = Modify_table(data_row89("m_center")) : bnumber35 = Modify_table(bnumber35) : bnumber35 = Modify_table(bnumber35)
+                bnumber = Modify_table(data_row89("bill8")) : bnumber = Modify_table(bnumber) : bnumber = Modify_table(bnumber)
+                bnumber39 = Modify_table(data_row89("acount")) : bnumber39 = Modify_table(bnumber39) : bnumber39 = Modify_table(bnumber39)
+                bnumber43 = Modify_table(data_row89("opp_aco")) : bnumber43 = Modify_table(bnumber43) : bnumber43 = Modify_table(bnumber43)
+                bnumber41 = Modify_table(data_row89("m_discount")) : bnumber41 = Modify_table(bnumber41) : bnumber41 = Modify_table(bnumber41)
+                bnumber51 = Modify_table(data_row89("m_tran")) : bnumber51 = Modify_table(bnumber51) : bnumber51 = Modify_table(bnumber51)
+                amo4 = Modify_table(data_row89("amo4")) : amo4 = Modify_table(amo4) : amo4 = Modify_table(amo4)
+                bnumber20 = Modify_table(data_row89("bill9")) : bnumber20 = Modify_table(bnumber20) : bnumber20 = Modify_table(bnumber20)
+                ACC_VAT = Modify_table(data_row89("bill97")) : ACC_VAT = Modify_table(ACC_VAT) : ACC_VAT = Modify_table(ACC_VAT)
+                ACC_VAT11 = Modify_table(data_row89("bill151")) : ACC_VAT11 = Modify_table(ACC_VAT11) : ACC_VAT11 = Modify_table(ACC_VAT11)
+                ' The goods-delivery account of a delivery order: bill43, else bas249, as the edit clears it.
+                bnumber44 = data_row89("bill43")
+                If bnumber44 = "" Then bnumber44 = bas249
+                bnumber44 = Modify_table(bnumber44) : bnumber44 = Modify_table(bnumber44) : bnumber44 = Modify_table(bnumber44)
                 ' Each invoice line clears its stock rows according to sum6: 1 and 6 alike, 4 with
                 ' its components, 5 with an account as well.
                 For ty = 0 To kk89

@@ -309,9 +309,7 @@ Partial Public Class Form263
             ' afterwards.
             save11 = "1"
             ToolStripButton2_Click(sender, e)
-            save11 = "0"
         Catch ex As Exception
-            save11 = "0"
             ' On failure the payment fields are zeroed and the payment panel closes.
             TextBox23.Text = ""
             Label99.Text = "0"
@@ -319,6 +317,8 @@ Partial Public Class Form263
             TextBox16.Text = "0"
             Panel2.Visible = False
             DataGridView1.Enabled = True
+        Finally
+            save11 = "0"
         End Try
     End Sub
 

@@ -290,6 +290,8 @@ Partial Public Class Form263
                         now_branch = ""
 
                         Cler_datagrid()
+                        Label72.Text = ""
+                        Label69.Text = ""
                     ElseIf kk15 >= 0 Then
                         ' Header fields are repeated on every line row, and they are read from the
                         ' last one.
@@ -839,15 +841,10 @@ Partial Public Class Form263
 
                             DataGridView1.Rows(i).Cells("Column67").Value = data_row15.Item("bill141")
                         Next
-                    End If
-                    ' These are read from data_row15 as the line loop left it, which is the last
-                    ' line row. A number with no rows has no such row, so they are cleared instead.
-                    If kk15 >= 0 Then
+                        ' These are read from data_row15 as the line loop left it, which is the
+                        ' last line row.
                         Label72.Text = data_row15.Item("bill142")
                         Label69.Text = data_row15.Item("bill143")
-                    Else
-                        Label72.Text = ""
-                        Label69.Text = ""
                     End If
 
                     ' Commits any cell still in edit, so the totals below read committed values.

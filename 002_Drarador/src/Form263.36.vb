@@ -451,12 +451,9 @@ Partial Public Class Form263
                         ' Column28 always starts empty for loaded lines.
                         DataGridView1.Rows(i).Cells("Column28").Value = ""
                     Next i
-                End If
 
-                ' After the loop, data_row15 is the last line again, so these two header values
-                ' are set once more from it after the grid fill. The blank new invoice keeps its
-                ' own values.
-                If kk15 >= 0 Then
+                    ' After the loop, data_row15 is the last line again, so these two header
+                    ' values are set once more from it after the grid fill.
                     Label22.Text = data_row15.Item("bill1")
                     TextBox40.Text = data_row15.Item("bill3")
                 End If

@@ -35,72 +35,67 @@ Partial Public Class Form35
             r1_nd = -1
             DataGridView1.Rows.Clear()
 
-            Try
-                ' Deletes lines with an empty bkind, then lines whose sale no longer exists in
-                ' bill2, in the table of the item in Label26 over the pickers' dates. Any error
-                ' ends the run with its message.
-                Dim cname As String = If(CheckBox3.Checked, current_item_table(Label26.Text.Trim), "")
-                If CheckBox3.Checked = True AndAlso cname <> "" Then
-                    strSQL3 = "select * from " & cname & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
-                    data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
-                    data_set3 = New DataSet
-                    data_adapter3.Fill(data_set3)
+            ' Deletes lines with an empty bkind, then lines whose sale no longer exists in
+            ' bill2, in the table of the item in Label26 over the pickers' dates. Any error
+            ' ends the run with its message.
+            Dim cname As String = If(CheckBox3.Checked, current_item_table(Label26.Text.Trim), "")
+            If CheckBox3.Checked = True AndAlso cname <> "" Then
+                strSQL3 = "select * from " & cname & " WHERE bkind = '' order by bdate ASC ,orderz ASC "
+                data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
 
-                    kk3 = data_set3.Tables(0).Rows.Count - 1
-                    For i = 0 To kk3
-                        data_row3 = data_set3.Tables(0).Rows.Item(i)
+                kk3 = data_set3.Tables(0).Rows.Count - 1
+                For i = 0 To kk3
+                    data_row3 = data_set3.Tables(0).Rows.Item(i)
 
-                        serial1 = data_row3.Item("serial")
+                    serial1 = data_row3.Item("serial")
 
-                        delet_record1(cname, "serial", serial1)
-                    Next
+                    delet_record1(cname, "serial", serial1)
+                Next
 
-                    strSQL3 = "select * from " & cname & " WHERE bdate >= '" & Format(DateTimePicker1.Value, "yyyy/MM/dd") & "' and bdate <= '" & Format(DateTimePicker2.Value, "yyyy/MM/dd") & "' order by bdate ASC ,orderz ASC "
-                    data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
-                    data_set3 = New DataSet
-                    data_adapter3.Fill(data_set3)
+                strSQL3 = "select * from " & cname & " WHERE bdate >= '" & Format(DateTimePicker1.Value, "yyyy/MM/dd") & "' and bdate <= '" & Format(DateTimePicker2.Value, "yyyy/MM/dd") & "' order by bdate ASC ,orderz ASC "
+                data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
 
-                    kk3 = data_set3.Tables(0).Rows.Count - 1
-                    For i = 0 To kk3
-                        data_row3 = data_set3.Tables(0).Rows.Item(i)
+                kk3 = data_set3.Tables(0).Rows.Count - 1
+                For i = 0 To kk3
+                    data_row3 = data_set3.Tables(0).Rows.Item(i)
 
-                        bkind1 = data_row3.Item("bkind")
-                        m11 = data_row3.Item("mat11")
-                        bnumber1 = Val(data_row3.Item("bnumber"))
-                        mm19 = data_row3.Item("mat19")
-                        serial1 = data_row3.Item("serial")
+                    bkind1 = data_row3.Item("bkind")
+                    m11 = data_row3.Item("mat11")
+                    bnumber1 = Val(data_row3.Item("bnumber"))
+                    mm19 = data_row3.Item("mat19")
+                    serial1 = data_row3.Item("serial")
 
-                        ' Only sales lines that carry a mat19 value are checked. Such a line is
-                        ' deleted when no bill2 row has the same bill number, this item and the
-                        ' same bill40.
-                        If mm19 <> "" Then
-                            If bkind1 = "مبيع نقدي" Or bkind1 = "مبيع آجل" Or bkind1 = "مبيع بطاقة" Then
+                    ' Only sales lines that carry a mat19 value are checked. Such a line is
+                    ' deleted when no bill2 row has the same bill number, this item and the
+                    ' same bill40.
+                    If mm19 <> "" Then
+                        If bkind1 = "مبيع نقدي" Or bkind1 = "مبيع آجل" Or bkind1 = "مبيع بطاقة" Then
 
-                                strSQL4 = "select * from bill2 where bnumber = @bnumber and amo1= @amo1 and bill40 = @bill40"
+                            strSQL4 = "select * from bill2 where bnumber = @bnumber and amo1= @amo1 and bill40 = @bill40"
 
-                                data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
-                                data_adapter4.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(bnumber1))
-                                data_adapter4.SelectCommand.Parameters.AddWithValue("@amo1", Label26.Text)
-                                data_adapter4.SelectCommand.Parameters.AddWithValue("@bill40", mm19)
-                                data_set4 = New DataSet
-                                data_adapter4.Fill(data_set4)
-                                kk4 = data_set4.Tables(0).Rows.Count - 1
+                            data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
+                            data_adapter4.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(bnumber1))
+                            data_adapter4.SelectCommand.Parameters.AddWithValue("@amo1", Label26.Text)
+                            data_adapter4.SelectCommand.Parameters.AddWithValue("@bill40", mm19)
+                            data_set4 = New DataSet
+                            data_adapter4.Fill(data_set4)
+                            kk4 = data_set4.Tables(0).Rows.Count - 1
 
-                                If kk4 < 0 Then
-                                    kk4 = kk4
-                                    delet_record1(cname, "serial", serial1)
-                                Else
-                                    kk4 = kk4
-                                End If
+                            If kk4 < 0 Then
+                                kk4 = kk4
+                                delet_record1(cname, "serial", serial1)
+                            Else
+                                kk4 = kk4
                             End If
                         End If
-                    Next
+                    End If
+                Next
 
-                End If
-
-            Catch ex As Exception
-                Throw
-            End Try
+            End If
 
             ' DoEvents lets the form repaint between the long steps.
             Application.DoEvents()

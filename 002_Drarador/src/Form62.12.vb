@@ -363,26 +363,16 @@ Partial Public Class Form62
                 data_set2 = New DataSet
                 data_adapter2.Fill(data_set2)
                 kk2 = data_set2.Tables(0).Rows.Count - 1
-                Dim old_st As String
                 ' The query sets no order, so a taa02 is skipped when ComboBox11 already holds it.
                 For k As Integer = 0 To kk2
                     data_row2 = data_set2.Tables(0).Rows(k)
                     Dim replce2 As String
-                    If k = 0 Then
-                        replce2 = data_row2("taa02")
-                        ' ComboBox11 and ComboBox12 are always added to together, so the same
-                        ' index pairs a taa02 with its taa06.
+                    replce2 = data_row2("taa02")
+                    ' ComboBox11 and ComboBox12 are always added to together, so the same
+                    ' index pairs a taa02 with its taa06.
+                    If Not ComboBox11.Items.Contains(replce2) Then
                         ComboBox11.Items.Add(replce2)
                         ComboBox12.Items.Add(data_row2("taa06"))
-                        old_st = replce2
-                    Else
-
-                        replce2 = data_row2("taa02")
-                        If Not ComboBox11.Items.Contains(replce2) Then
-                            ComboBox11.Items.Add(replce2)
-                            ComboBox12.Items.Add(data_row2("taa06"))
-                            old_st = replce2
-                        End If
                     End If
                 Next
                 Label134.Text = ""

@@ -481,20 +481,19 @@ Partial Public Class Form62
                                 sub1 = data_row11("sub1")
                                 sub2 = data_row11("sub2")
 
-                            End If
+                                ' Cost per chosen unit: unit1 takes the last mmed as it is, unit2
+                                ' multiplies it by sub1 and unit3 by sub2. With mmed 2 and sub1 12,
+                                ' a row in unit2 costs 24. A unit matching none of the three leaves
+                                ' Column18 empty, which Val reads as 0, and so does a component not
+                                ' found in treetable1.
+                                If qu = unit1 Then
+                                    DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c.ToString(countn))
+                                ElseIf qu = unit2 Then
+                                    DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c * sub1)
+                                ElseIf qu = unit3 Then
+                                    DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c * sub2)
+                                End If
 
-                            ' Cost per chosen unit: unit1 takes the last mmed as it is, unit2
-                            ' multiplies it by sub1 and unit3 by sub2. With mmed 2 and sub1 12, a
-                            ' row in unit2 costs 24. A unit matching none of the three leaves
-                            ' Column18 empty, which Val reads as 0, and so does a component not
-                            ' found in treetable1.
-                            If kk11 < 0 Then
-                            ElseIf qu = unit1 Then
-                                DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c.ToString(countn))
-                            ElseIf qu = unit2 Then
-                                DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c * sub1)
-                            ElseIf qu = unit3 Then
-                                DataGridView2.Rows(j).Cells("Column18").Value = CDbl(c * sub2)
                             End If
 
                             ' Line cost is unit cost times the quantity in Column15, so 24 with

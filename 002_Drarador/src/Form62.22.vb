@@ -905,9 +905,8 @@ Partial Public Class Form62
             ProgressBar1.Value = 0
             lodd_tre = 0
 
-            ' These locals hide the field d for the rest of this block.
+            ' This local hides the field d for the rest of this block.
             Dim d As String
-            Dim m As String
             ComboBox11.Items.Clear()
             ComboBox12.Items.Clear()
 
@@ -924,18 +923,10 @@ Partial Public Class Form62
             ' kept row, so their indexes stay paired.
             For s As Integer = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(s)
-                If s = 0 Then
-                    d = data_row2.Item("taa02")
+                d = data_row2.Item("taa02")
+                If Not ComboBox11.Items.Contains(d) Then
                     ComboBox11.Items.Add(d)
                     ComboBox12.Items.Add(data_row2.Item("taa06"))
-                    m = d
-                Else
-                    d = data_row2.Item("taa02")
-                    If Not ComboBox11.Items.Contains(d) Then
-                        ComboBox11.Items.Add(d)
-                        ComboBox12.Items.Add(data_row2.Item("taa06"))
-                        m = d
-                    End If
                 End If
             Next
 

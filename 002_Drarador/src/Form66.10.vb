@@ -117,7 +117,7 @@ Partial Public Class Form66
         Try
             lap_datagridveiw1()
             For hh1 = 0 To cr11
-                If mtgg Is Nothing OrElse hh1 > mtgg Then
+                If hh1 > mtgg Then
                     i_kode = DataGridView1.Rows(hh1).Cells("Column1").Value.ToString()
                     i_name = DataGridView1.Rows(hh1).Cells("Column2").Value.ToString()
                     If i_kode.Trim().Contains(TextBox5.Text.Trim()) Then

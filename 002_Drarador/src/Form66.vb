@@ -201,9 +201,10 @@ Partial Public Class Form66
     Private item As ListViewItem
     Dim stor11 As String
     ''' <summary>
-    ''' The As String applies to i_name, i_kode and mtgg together. All three are Public.
+    ''' The As String applies to i_name and i_kode together. Both are Public.
     ''' </summary>
-    Public i_name, i_kode, mtgg As String
+    Public i_name, i_kode As String
+    Public mtgg As String = "-1"
 
     Private serch_name1 As String
 

@@ -10,7 +10,8 @@ Partial Public Class Form80
     Public strSQL35 As String
     Public strSQL4 As String
     Public kk35 As Integer
-    Public i_name, i_kode, mtgg As String
+    Public i_name, i_kode As String
+    Public mtgg As String = "-1"
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         Try
@@ -209,7 +210,7 @@ Partial Public Class Form80
             ' Find-next: only rows after mtgg, the index of the last match, are searched. The item
             ' code is checked before the name, and Contains is case-sensitive.
             For a As Integer = 0 To cr11
-                If mtgg Is Nothing OrElse a > mtgg Then
+                If a > mtgg Then
                     i_kode = DataGridView1.Rows(a).Cells("Column7").Value.ToString()
                     i_name = DataGridView1.Rows(a).Cells("Column1").Value.ToString()
                     If i_kode.Trim.Contains(Me.TextBox5.Text.Trim) = True Then

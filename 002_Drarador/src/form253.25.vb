@@ -84,123 +84,121 @@ Partial Public Class form253
                 If kk89 < 0 Then
                     Exit Sub
                 End If
-                If kk89 >= 0 Then
-                    ' Header values such as bill40 and the account fields are read from the last
-                    ' line. They are assumed equal on every line of the invoice.
-                    data_row89 = data_set89.Tables(0).Rows(kk89)
-                    acc_id_nqdy2 = data_row89("bill40")
+                ' Header values such as bill40 and the account fields are read from the last
+                ' line. They are assumed equal on every line of the invoice.
+                data_row89 = data_set89.Tables(0).Rows(kk89)
+                acc_id_nqdy2 = data_row89("bill40")
 
-                    ' Only invoices of kind "i18" carry the extra accounts in bill23, bill79,
-                    ' bill88, bill24, bill86 and bill89. Each account is cleared only when its
-                    ' field is not empty.
-                    If data_row89("bill16") = "i18" Then
-                        If data_row89("bill23") <> "" Then
-                            ' The value goes through Modify_table three times and the result is
-                            ' used as a table name. Every account field here uses the same three
-                            ' passes, so changing the count changes which table is targeted.
-                            acc_mbhsilat = Modify_table(data_row89("bill23"))
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        End If
+                ' Only invoices of kind "i18" carry the extra accounts in bill23, bill79,
+                ' bill88, bill24, bill86 and bill89. Each account is cleared only when its
+                ' field is not empty.
+                If data_row89("bill16") = "i18" Then
+                    If data_row89("bill23") <> "" Then
+                        ' The value goes through Modify_table three times and the result is
+                        ' used as a table name. Every account field here uses the same three
+                        ' passes, so changing the count changes which table is targeted.
+                        acc_mbhsilat = Modify_table(data_row89("bill23"))
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    End If
 
-                        If data_row89("bill79") <> "" Then
-                            acc_mbhsilat = Modify_table(data_row89("bill79"))
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        End If
+                    If data_row89("bill79") <> "" Then
+                        acc_mbhsilat = Modify_table(data_row89("bill79"))
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    End If
 
-                        If data_row89("bill88") <> "" Then
-                            acc_mbhsilat = Modify_table(data_row89("bill88"))
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        End If
+                    If data_row89("bill88") <> "" Then
+                        acc_mbhsilat = Modify_table(data_row89("bill88"))
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    End If
 
-                        If data_row89("bill24") <> "" Then
-                            acc_mbhsilat = Modify_table(data_row89("bill24"))
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        End If
+                    If data_row89("bill24") <> "" Then
+                        acc_mbhsilat = Modify_table(data_row89("bill24"))
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    End If
 
-                        If data_row89("bill86") <> "" Then
-                            acc_mbhsilat = Modify_table(data_row89("bill86"))
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        End If
+                    If data_row89("bill86") <> "" Then
+                        acc_mbhsilat = Modify_table(data_row89("bill86"))
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    End If
 
-                        If data_row89("bill89") <> "" Then
-                            acc_mbhsilat = Modify_table(data_row89("bill89"))
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            acc_mbhsilat = Modify_table(acc_mbhsilat)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                            Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        End If
-
-
+                    If data_row89("bill89") <> "" Then
+                        acc_mbhsilat = Modify_table(data_row89("bill89"))
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        acc_mbhsilat = Modify_table(acc_mbhsilat)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                        Delet_record90(acc_mbhsilat, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
                     End If
 
 
-                    Acc_bnumber = Modify_table(data_row89("m_center"))
-                    Acc_bnumber = Modify_table(Acc_bnumber)
-                    Acc_bnumber = Modify_table(Acc_bnumber)
+                End If
 
-                    Acc_hsom = Modify_table(data_row89("bill8"))
-                    Acc_hsom = Modify_table(Acc_hsom)
-                    Acc_hsom = Modify_table(Acc_hsom)
 
-                    acc_aco = Modify_table(data_row89("acount"))
-                    acc_aco = Modify_table(acc_aco)
-                    acc_aco = Modify_table(acc_aco)
+                Acc_bnumber = Modify_table(data_row89("m_center"))
+                Acc_bnumber = Modify_table(Acc_bnumber)
+                Acc_bnumber = Modify_table(Acc_bnumber)
 
-                    acc_aco_op = Modify_table(data_row89("opp_aco"))
-                    acc_aco_op = Modify_table(acc_aco_op)
-                    acc_aco_op = Modify_table(acc_aco_op)
+                Acc_hsom = Modify_table(data_row89("bill8"))
+                Acc_hsom = Modify_table(Acc_hsom)
+                Acc_hsom = Modify_table(Acc_hsom)
 
-                    acc_discout = Modify_table(data_row89("m_discount"))
-                    acc_discout = Modify_table(acc_discout)
-                    acc_discout = Modify_table(acc_discout)
+                acc_aco = Modify_table(data_row89("acount"))
+                acc_aco = Modify_table(acc_aco)
+                acc_aco = Modify_table(acc_aco)
 
-                    Acc_mtran = Modify_table(data_row89("m_tran"))
-                    Acc_mtran = Modify_table(Acc_mtran)
-                    Acc_mtran = Modify_table(Acc_mtran)
+                acc_aco_op = Modify_table(data_row89("opp_aco"))
+                acc_aco_op = Modify_table(acc_aco_op)
+                acc_aco_op = Modify_table(acc_aco_op)
 
-                    Acc_Tax_Dec = Modify_table(data_row89("amo4"))
-                    Acc_Tax_Dec = Modify_table(Acc_Tax_Dec)
-                    Acc_Tax_Dec = Modify_table(Acc_Tax_Dec)
+                acc_discout = Modify_table(data_row89("m_discount"))
+                acc_discout = Modify_table(acc_discout)
+                acc_discout = Modify_table(acc_discout)
 
-                    Acc_tasnif = Modify_table(data_row89("bill9"))
-                    Acc_tasnif = Modify_table(Acc_tasnif)
-                    Acc_tasnif = Modify_table(Acc_tasnif)
+                Acc_mtran = Modify_table(data_row89("m_tran"))
+                Acc_mtran = Modify_table(Acc_mtran)
+                Acc_mtran = Modify_table(Acc_mtran)
 
-                    ACC_VAT = Modify_table(data_row89("bill97"))
-                    ACC_VAT = Modify_table(ACC_VAT)
-                    ACC_VAT = Modify_table(ACC_VAT)
+                Acc_Tax_Dec = Modify_table(data_row89("amo4"))
+                Acc_Tax_Dec = Modify_table(Acc_Tax_Dec)
+                Acc_Tax_Dec = Modify_table(Acc_Tax_Dec)
 
-                    ' This account name comes from the form's ComboBox22, not from the loaded row.
-                    ' Its entries are removed only while the box shows a value.
-                    If ComboBox22.Text <> "" Then
-                        Tax_dec1 = Modify_table(ComboBox22.Text)
-                        Tax_dec1 = Modify_table(Tax_dec1)
-                        Tax_dec1 = Modify_table(Tax_dec1)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
-                        Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
-                    End If
+                Acc_tasnif = Modify_table(data_row89("bill9"))
+                Acc_tasnif = Modify_table(Acc_tasnif)
+                Acc_tasnif = Modify_table(Acc_tasnif)
+
+                ACC_VAT = Modify_table(data_row89("bill97"))
+                ACC_VAT = Modify_table(ACC_VAT)
+                ACC_VAT = Modify_table(ACC_VAT)
+
+                ' This account name comes from the form's ComboBox22, not from the loaded row.
+                ' Its entries are removed only while the box shows a value.
+                If ComboBox22.Text <> "" Then
+                    Tax_dec1 = Modify_table(ComboBox22.Text)
+                    Tax_dec1 = Modify_table(Tax_dec1)
+                    Tax_dec1 = Modify_table(Tax_dec1)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i1", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i2", "acunt15", "", "acunt11", acc_id_nqdy2)
+                    Delet_record90(Tax_dec1, "bnumber", now_number_bill, "acunt7", "i18", "acunt15", "", "acunt11", acc_id_nqdy2)
                 End If
 
                 'حذف التوريد

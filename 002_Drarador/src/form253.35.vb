@@ -438,8 +438,6 @@ Partial Public Class form253
                         ' into it.
                         DataGridView1.Rows(i).Cells("Column28").Value = ""
                     Next
-                End If
-                If kk15 >= 0 Then
                     Label22.Text = data_row15.Item("bill1")
                     TextBox40.Text = data_row15.Item("bill3")
                 End If
