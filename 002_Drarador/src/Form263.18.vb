@@ -281,6 +281,7 @@ Partial Public Class Form263
                 data_adapter20.Fill(data_set20)
                 kk20 = data_set20.Tables(0).Rows.Count - 1
                 ComboBox19.Items.Clear()
+                ComboBox20.Items.Clear()
                 For i = "0" To kk20
                     data_row20 = data_set20.Tables(0).Rows(i)
                     ' The blank entry is added once, before the first name, giving each list an
