@@ -24,7 +24,7 @@ Partial Public Class Form263
             End If
             ' Without an account the customer's own history cannot be queried, so the general
             ' last-sale price is used instead.
-            If t2 = "" And t3 = "سعرآخر بيع للزبون" Then t3 = "آخر بيع"
+            If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then t3 = "آخر بيع"
             ' AND binds tighter than OR, so the name must match together with whichever of
             ' mnumber, trem10 or trem11 holds the code.
             strsql12 = "select * from treetable1 where mnumber = @t5 and mname = @t1 or " &
@@ -360,9 +360,9 @@ Partial Public Class Form263
                     If unit_one = t4 Then
                         d_price = cost
                     ElseIf unit_two = t4 Then
-                        d_price = cost * sub1
+                        d_price = cost
                     ElseIf unit_three = t4 Then
-                        d_price = cost * sub2
+                        d_price = cost
                     End If
                 ElseIf t3 = "آخر شراء" Or t3 = "Last purchase" Then
                     name2 = Modify_table(data_row12("mcom"))
