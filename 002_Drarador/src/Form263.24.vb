@@ -62,8 +62,7 @@ Partial Public Class Form263
             data_adapter11.Fill(data_set11)
             kk11 = data_set11.Tables(0).Rows.Count - 1
             ' Row count minus one equals 0 only when exactly one treetable1 row matches the code.
-            ' With no match or several matches, nothing below runs and the menu keeps its old
-            ' prices.
+            ' With no match or several matches, the item's price and profit entries are emptied.
             If kk11 = "0" Then
                 data_row11 = data_set11.Tables(0).Rows(kk11)
                 ToolStripComboBox1.Items.Add(data_row11("unite1"))
@@ -228,6 +227,12 @@ Partial Public Class Form263
                     ToolStripMenuItem12.Visible = False
                     ToolStripMenuItem13.Visible = False
                 End If
+            Else
+                ToolStripMenuItem8.Text = "سعر آخر بيع عام : "
+                ToolStripMenuItem9.Text = "سعر آخر بيع للزبون : "
+                ToolStripMenuItem11.Text = "سعر آخر شراء : "
+                ToolStripMenuItem10.Text = "السعر الوسطي : "
+                ToolStripMenuItem12.Text = "ربح المادة : "
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4402")
