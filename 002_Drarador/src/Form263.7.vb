@@ -66,7 +66,7 @@ Partial Public Class Form263
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
 
     End Sub
