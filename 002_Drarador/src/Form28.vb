@@ -295,8 +295,8 @@ Public Class Form28
                     insert_record001("libraa16", taab, x, DomainUpDown1.Text, "", "", "", "", "", "", "")
                 Next
             End If
-            ' insert_record001 shows its own errors and does not rethrow them, so this message
-            ' appears even if an insert failed.
+            ' insert_record001 shows its own errors and rethrows them, so this message appears
+            ' only when every insert succeeded.
             MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4208")
@@ -319,6 +319,7 @@ Public Class Form28
             oCmd1.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -354,6 +355,7 @@ Public Class Form28
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4820")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -372,6 +374,7 @@ Public Class Form28
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4210")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -379,7 +382,7 @@ Public Class Form28
 
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         Try
-            If Val(Label4.Text) < 0 Then Exit Sub
+            If Val(Label4.Text) <= 0 Then Exit Sub
             If MessageBox.Show("هل تريد حذف البطاقة بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> DialogResult.OK Then
                 Exit Sub
             End If
