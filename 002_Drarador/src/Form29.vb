@@ -384,7 +384,7 @@ Public Class Form29
                     ' The position of each store in snumber order picks its quantity slot. Row 0
                     ' is also the point where the A1 line is written, so an empty stores1 table
                     ' shows no quantities at all. Inserting or renumbering stores shifts which
-                    ' quantity each store name gets. Stores past position 15 are never shown.
+                    ' quantity each store name gets. Stores past position 14 are never shown.
                     strSQL34 = "select * from stores1 order by snumber asc"
                     data_adapter34 = New SqlClient.SqlDataAdapter(strSQL34, CSUD)
                     data_set34 = New DataSet
@@ -435,46 +435,41 @@ Public Class Form29
                                 item.SubItems.Add(CStr(A8) & "م2")
                             End If
                         ElseIf k = 7 Then
-                            If A8 > 0 Then
-                                item = ListView1.Items.Add(tt55)
-                                item.SubItems.Add(CStr(A8) & "م2")
-                            End If
-                        ElseIf k = 8 Then
                             If A9 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A9) & "م2")
                             End If
-                        ElseIf k = 9 Then
+                        ElseIf k = 8 Then
                             If A10 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A10) & "م2")
                             End If
-                        ElseIf k = 10 Then
+                        ElseIf k = 9 Then
                             If A11 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A11) & "م2")
                             End If
-                        ElseIf k = 11 Then
+                        ElseIf k = 10 Then
                             If A12 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A12) & "م2")
                             End If
-                        ElseIf k = 12 Then
+                        ElseIf k = 11 Then
                             If A13 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A13) & "م2")
                             End If
-                        ElseIf k = 13 Then
+                        ElseIf k = 12 Then
                             If A14 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A14) & "م2")
                             End If
-                        ElseIf k = 14 Then
+                        ElseIf k = 13 Then
                             If A15 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A15) & "م2")
                             End If
-                        ElseIf k = 15 Then
+                        ElseIf k = 14 Then
                             If A16 > 0 Then
                                 item = ListView1.Items.Add(tt55)
                                 item.SubItems.Add(CStr(A16) & "م2")
@@ -487,7 +482,8 @@ Public Class Form29
 
 
         Catch ex As Exception
-
+            tgbn = -1
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
 
@@ -516,9 +512,12 @@ Public Class Form29
     End Sub
 
     Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
-        ' The text is converted to Integer on the way in. Non-numeric text raises a conversion
-        ' error before infooo1 runs. Leading zeros are lost, so "007" queries code '7'.
-        infooo1(TextBox1.Text.Trim)
+        ' The text is converted to Integer on the way in. Non-numeric text is ignored and
+        ' infooo1 does not run. Leading zeros are lost, so "007" queries code '7'.
+        Dim mcode As Integer
+        If Integer.TryParse(TextBox1.Text.Trim, mcode) Then
+            infooo1(mcode)
+        End If
 
     End Sub
 End Class
