@@ -435,6 +435,7 @@ goto3:
             Dim connection As SqlClient.SqlConnection
             connection = New SqlClient.SqlConnection(m_ConnectString)
             connection.Open()
+            connection.Dispose()
 
             data_adapter = New SqlClient.SqlDataAdapter(newcmd, m_ConnectString)
             data_set = New DataSet
@@ -469,9 +470,10 @@ goto3:
                 MenuItem9.Enabled = False
             End If
 
-            ' A voucher whose brank is above urank is not shown, because the handler returns
-            ' before the grid is rebound.
+            ' A voucher whose brank is above urank is not shown: clear_voucher empties the grid,
+            ' lists and totals and disables edit, delete and print.
             If urank < Val(DomainUpDown1.Text.Trim) Then
+                clear_voucher()
                 Exit Sub
             End If
             DisplayResults()
@@ -593,7 +595,8 @@ goto3:
 
             MsgBox(r.Message, MsgBoxStyle.Exclamation, "DorroRio - A1957")
 
-
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
     ''' <summary>
