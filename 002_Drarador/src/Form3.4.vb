@@ -64,6 +64,7 @@ Partial Public Class Form3
 
 			Dim cn As New SqlConnection(m_ConnectString)
 			cn.Open()
+			cn.Close()
 
 			' The adapter gets the connect string, not cn, so Fill opens and closes its own
 			' connection.
@@ -104,6 +105,7 @@ Partial Public Class Form3
 			' The binding must stay first. A user rank of 3 against a voucher rank of 5 stops here
 			' before any line is shown.
 			If urank < Val(DomainUpDown1.Text.Trim) Then
+				clear_voucher()
 				Exit Sub
 			End If
 
@@ -254,6 +256,10 @@ Partial Public Class Form3
 
 			' At s the backward moves (Label13, Label15) are disabled, and at h the forward ones
 			' (Label14, Label16).
+			Label13.Enabled = True
+			Label14.Enabled = True
+			Label15.Enabled = True
+			Label16.Enabled = True
 			If k = s Then
 				Label13.Enabled = False
 				Label15.Enabled = False
@@ -279,6 +285,7 @@ Partial Public Class Form3
 
 			Dim cn As New SqlConnection(m_ConnectString)
 			cn.Open()
+			cn.Close()
 
 			data_adapter = New SqlDataAdapter(sql, m_ConnectString)
 			data_set = New DataSet()
@@ -310,6 +317,7 @@ Partial Public Class Form3
 			End If
 
 			If urank < Val(DomainUpDown1.Text) Then
+				clear_voucher()
 				Exit Sub
 			End If
 
@@ -449,6 +457,7 @@ Partial Public Class Form3
 
 		Dim cn As New SqlConnection(m_ConnectString)
 		cn.Open()
+		cn.Close()
 
 		data_adapter = New SqlDataAdapter(sql, m_ConnectString)
 		data_set = New DataSet()
@@ -572,7 +581,31 @@ Partial Public Class Form3
 				MenuItem7.Enabled = False
 			End If
 
+		Else
+			clear_voucher()
 		End If
+	End Sub
+
+	''' <summary>
+	''' A voucher above the user's rank: its number stays in TextBox1, the grid, lists and totals
+	''' are emptied and the edit, delete and print controls disabled.
+	''' </summary>
+	Private Sub clear_voucher()
+		DataGrid1.DataSource = data_set.Tables(0).Clone()
+		ListBox3.Items.Clear()
+		ListBox4.Items.Clear()
+		lin = -1
+		Label9.Text = ""
+		Label10.Text = ""
+		Label11.Text = "00.00"
+		Label12.Text = "00.00"
+		Label24.Enabled = False
+		MenuItem2.Enabled = False
+		Label25.Enabled = False
+		MenuItem4.Enabled = False
+		Label17.Enabled = False
+		MenuItem9.Enabled = False
+		Me.Cursor = Cursors.Default
 	End Sub
 
 End Class
