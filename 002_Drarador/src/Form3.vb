@@ -15,7 +15,7 @@ Partial Public Class Form3
     ''' every control on that thread, not only this window.
     ''' </summary>
     Public Declare Auto Function ActivateKeyboardLayout Lib "user32" _
-        (ByVal HKL As Long, ByVal flags As Long) As Long
+        (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 
     'Raised to tell subscribers which record was selected.
     Public Event RecordSelected As RecordSelectedEventHandler
