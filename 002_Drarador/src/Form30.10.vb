@@ -1050,11 +1050,8 @@ Partial Public Class Form30
 
 
                 ' Only the controls named in this branch are reset. ToolStripTextBox2,
-                ' ToolStripLabel7, ComboBox4, CheckBox48, CheckBox51 to CheckBox53 and the whole
-                ' CheckBox48 block keep what they showed before. That block is TextBox115,
-                ' TextBox119, TextBox123, TextBox127, Label112, Label113, Button317 to Button322
-                ' and their cli flags. After an earlier successful load, those controls still show
-                ' that load's values.
+                ' ToolStripLabel7 and ComboBox4 keep what they showed before. After an earlier
+                ' successful load, those controls still show that load's values.
                 ComboBox3.Text = ""
                 TextBox14.Text = ""
 
@@ -1078,6 +1075,27 @@ Partial Public Class Form30
                 TextBox66.Text = ""
                 TextBox71.Text = ""
                 TextBox76.Text = ""
+
+                CheckBox48.Checked = False
+                CheckBox51.Checked = False
+                CheckBox52.Checked = False
+                CheckBox53.Checked = False
+                TextBox123.Text = "30"
+                TextBox127.Text = "10"
+                TextBox119.Text = "10"
+                TextBox115.Text = "10"
+                Label113.Text = "Arial"
+                Label112.Text = "12"
+                cli322 = 0
+                Button322.BackColor = Color.Transparent
+                cli321 = 0
+                Button321.BackColor = Color.Transparent
+                cli320 = 0
+                Button320.BackColor = Color.Transparent
+                cli319 = 1
+                Button319.BackColor = Color.Gold
+                Button318.BackColor = Color.Transparent
+                Button317.BackColor = Color.Transparent
 
                 ' Default layout numbers: in a block with four text boxes, the first box gets 30
                 ' and the other three get 10. In a block with five, the first box is blanked and
