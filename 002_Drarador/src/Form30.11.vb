@@ -10,6 +10,8 @@ Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class Form30
     Inherits System.Windows.Forms.Form
 
+    Private delet_record4_ok As Boolean
+
     ''' <summary>
     ''' First always asks for template 1. It does not look up the lowest stored number.
     ''' </summary>
@@ -119,11 +121,13 @@ Partial Public Class Form30
                 ' with that number and leaves other types that share the number.
                 delet_record4("drarador014", "taa01", k, "taa02", l105)
                 ' delet_record4 shows its own errors and does not rethrow them. This success
-                ' message therefore appears even when the delete failed.
-                MsgBox("تم حذف القالب بنجاح", MsgBoxStyle.Information + vbMsgBoxRight + vbOKOnly, "تنبيه")
-                ' After the delete, the Previous handler loads the number one below the one in the
-                ' text box.
-                ToolStripButton5_Click(sender, e)
+                ' message appears only when delet_record4_ok reports that the delete ran.
+                If delet_record4_ok Then
+                    MsgBox("تم حذف القالب بنجاح", MsgBoxStyle.Information + vbMsgBoxRight + vbOKOnly, "تنبيه")
+                    ' After the delete, the Previous handler loads the number one below the one in the
+                    ' text box.
+                    ToolStripButton5_Click(sender, e)
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + vbOKOnly, "DorroRio - A2675")
@@ -135,6 +139,7 @@ Partial Public Class Form30
     ''' parameters.
     ''' </summary>
     Sub delet_record4(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String)
+        delet_record4_ok = False
         oCmd = New SqlCommand
         ' A new connection is made for each call, so nothing stays open between deletes.
         oCmd.Connection = New SqlConnection(CSUD)
@@ -149,9 +154,10 @@ Partial Public Class Form30
             ' message box as a failed delete.
             oCmd.Connection.Open()
             oCmd1.ExecuteNonQuery()
+            delet_record4_ok = True
         Catch ex As Exception
-            ' The error is shown and swallowed here. Callers cannot tell whether any row was
-            ' deleted.
+            ' The error is shown and swallowed here. Callers read delet_record4_ok to tell
+            ' whether the delete ran.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + vbOKOnly, "DorroRio - A2676")
         Finally
             ' Close runs on success and on failure alike. The connection is released even if Open
