@@ -1291,9 +1291,9 @@ Partial Public Class Form30
             Button580.BackColor = Color.Transparent
 
             cli579 = 0
-            ' This group ends with Button570 rather than Button579. A later line sets Button570 to
-            ' Gold, and that later assignment decides its final colour.
-            Button570.BackColor = Color.Transparent
+            ' This group ends with Button579, whose flag and colour are reset together like the
+            ' others.
+            Button579.BackColor = Color.Transparent
 
             cli602 = 0
             Button602.BackColor = Color.Transparent
@@ -1838,8 +1838,7 @@ Partial Public Class Form30
             '===========================32=========================
 
             cli570 = 1
-            ' Button570 was made transparent earlier in this method. Because this line runs later,
-            ' Button570 ends up Gold, so this block must stay after that earlier one.
+            ' Button570 is the default choice of this group and ends up Gold.
             Button570.BackColor = Color.Gold
 
             Button571.BackColor = Color.Transparent
