@@ -5,9 +5,9 @@ Partial Public Class Form30
 
     ''' <summary>
     ''' Inserts one voucher layout row of 800 values, as the import screen (Form57) writes
-    ''' drarador014.
+    ''' drarador014. Gives True once the row is written; a failure is shown and gives False.
     ''' </summary>
-    Sub insert_record800(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String,
+    Function insert_record800(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String,
                         ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String,
                         ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String,
                         ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String,
@@ -140,7 +140,7 @@ Partial Public Class Form30
                         ByVal t780 As String, ByVal t781 As String, ByVal t782 As String, ByVal t783 As String, ByVal t784 As String, ByVal t785 As String,
                         ByVal t786 As String, ByVal t787 As String, ByVal t788 As String, ByVal t789 As String, ByVal t790 As String, ByVal t791 As String,
                         ByVal t792 As String, ByVal t793 As String, ByVal t794 As String, ByVal t795 As String, ByVal t796 As String, ByVal t797 As String,
-                        ByVal t798 As String, ByVal t799 As String, ByVal t800 As String)
+                        ByVal t798 As String, ByVal t799 As String, ByVal t800 As String) As Boolean
 
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
@@ -211,9 +211,11 @@ Partial Public Class Form30
 
 
             oCmd1.ExecuteNonQuery()
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A3045")
+            Return False
 
         Finally
 
@@ -223,7 +225,7 @@ Partial Public Class Form30
 
         End Try
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Rewrites the layout row whose serial is t0: t1 to t776 go into taa01 to taa776 in order,

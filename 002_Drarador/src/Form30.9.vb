@@ -10,12 +10,13 @@ Partial Public Class Form30
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds the next voucher number, optionally resets the flag on this customer's previous
-    ''' voucher, then inserts the new voucher row.
+    ''' Builds the next voucher number, inserts the new voucher row, then, once it is written,
+    ''' optionally resets the flag on this customer's previous voucher.
     ''' </summary>
     Public Sub saave()
         Try
             Dim serial, serial_wldia As Integer
+            Dim reset_previous As Boolean = False
             Dim nnno As String
             Dim groupedby As String = "سند"
             ' Only rows of this voucher kind are read. The last row in taa01 order supplies the
@@ -54,9 +55,9 @@ Partial Public Class Form30
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     ' The row is identified by its serial column, not by taa01.
                     serial_wldia = Val(data_row13.Item("serial"))
-                    ' This lookup and reset run before the insert, so the voucher being saved can
-                    ' never be picked up as the previous one.
-                    update_record1("drarador014", "0", serial_wldia)
+                    ' This lookup runs before the insert, so the voucher being saved can never be
+                    ' picked up as the previous one. The reset waits until the insert succeeds.
+                    reset_previous = True
                 End If
             Else
                 chh15 = 0
@@ -65,7 +66,7 @@ Partial Public Class Form30
             ' Arguments are positional and must follow insert_record800's parameter order. Each
             ' group holds a flag, amounts, two labels and four cli values. Val turns an empty text
             ' box into 0. The trailing empty strings fill the remaining parameters.
-            insert_record800("drarador014", nnno, "سند", ToolStripLabel7.Text, ComboBox3.Text.Trim,
+            Dim inserted As Boolean = insert_record800("drarador014", nnno, "سند", ToolStripLabel7.Text, ComboBox3.Text.Trim,
                               ComboBox4.Text.Trim, chh1, TextBox14.Text.Trim, Val(TextBox15.Text.Trim),
                              Val(TextBox16.Text.Trim), Val(TextBox13.Text.Trim), Val(TextBox12.Text.Trim),
                              Label17.Text, Label18.Text, cli4, cli5, cli6, cli70, chh2, Val(TextBox17.Text.Trim),
@@ -108,6 +109,10 @@ Partial Public Class Form30
                              "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                              "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                               "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+
+            If reset_previous AndAlso inserted Then
+                update_record1("drarador014", "0", serial_wldia)
+            End If
 
         Catch ex As Exception
             ' Any exception from the queries, the reset or the insert ends here. It is shown to
