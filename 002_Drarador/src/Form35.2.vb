@@ -301,23 +301,23 @@ Partial Public Class Form35
                     Dim y As New Form67
                     y.Show()
                 End If
-            ElseIf MenuItem1.Text.Substring(6, 12) = "مناقلة إدخال" Or MenuItem1.Text.Substring(6, 12) = "مناقلة إخراج" Then
+            ElseIf Mid(MenuItem1.Text, 7, 12) = "مناقلة إدخال" Or Mid(MenuItem1.Text, 7, 12) = "مناقلة إخراج" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form66
                 y.Show()
-            ElseIf MenuItem1.Text.Substring(6, 14) = "مرتجع شراء آجل" Then
+            ElseIf Mid(MenuItem1.Text, 7, 14) = "مرتجع شراء آجل" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form241
                 y.Show()
-            ElseIf MenuItem1.Text.Substring(6, 14) = "مرتجع مبيع آجل" Then
+            ElseIf Mid(MenuItem1.Text, 7, 14) = "مرتجع مبيع آجل" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form176
                 y.Show()
-            ElseIf MenuItem1.Text.Substring(6, 15) = "مرتجع شراء نقدي" Then
+            ElseIf Mid(MenuItem1.Text, 7, 15) = "مرتجع شراء نقدي" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form241
                 y.Show()
-            ElseIf MenuItem1.Text.Substring(6, 15) = "مرتجع مبيع نقدي" Then
+            ElseIf Mid(MenuItem1.Text, 7, 15) = "مرتجع مبيع نقدي" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form176
                 y.Show()
@@ -332,33 +332,33 @@ Partial Public Class Form35
         If MenuItem1.Text <> "" Then
 
 
-            If DataGridView1.Item(6, 3).Value = "دفع" Then
+            If DataGrid1.Item(ii, 3).ToString = "دفع" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form6
                 y.Show()
 
-            ElseIf DataGridView1.Item(6, 3).Value = "قبض" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "قبض" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form8
                 y.Show()
 
-            ElseIf DataGridView1.Item(6, 3).Value = "قيد" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "قيد" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form120
                 y.Show()
-            ElseIf DataGridView1.Item(6, 5).Value = "يومية" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "يومية" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form9
                 y.Show()
-            ElseIf DataGridView1.Item(6, 7).Value = "ميزانية" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "ميزانية" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form14
                 y.Show()
-            ElseIf DataGridView1.Item(6, 7).Value = "افتتاحي" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "افتتاحي" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form20
                 y.Show()
-            ElseIf DataGridView1.Item(6, 7).Value = "أول مدة" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "أول مدة" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form80
                 y.Show()
@@ -380,31 +380,31 @@ Partial Public Class Form35
                     Exit Sub
                 End If
                 y.Show()
-            ElseIf DataGridView1.Item(6, 8).Value = "مبيع آجل" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مبيع آجل" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form103
                 y.Show()
-            ElseIf DataGridView1.Item(6, 9).Value = "مبيع نقدي" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مبيع نقدي" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form103
                 y.Show()
-            ElseIf DataGridView1.Item(6, 12).Value = "مناقلة إدخال" Or DataGridView1.Item(6, 12).Value = "مناقلة إخراج" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مناقلة إدخال" Or DataGrid1.Item(ii, 3).ToString = "مناقلة إخراج" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form66
                 y.Show()
-            ElseIf DataGridView1.Item(6, 14).Value = "مرتجع شراء آجل" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مرتجع شراء آجل" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form241
                 y.Show()
-            ElseIf DataGridView1.Item(6, 14).Value = "مرتجع مبيع آجل" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مرتجع مبيع آجل" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form176
                 y.Show()
-            ElseIf DataGridView1.Item(6, 15).Value = "مرتجع شراء نقدي" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مرتجع شراء نقدي" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form241
                 y.Show()
-            ElseIf DataGridView1.Item(6, 15).Value = "مرتجع مبيع نقدي" Then
+            ElseIf DataGrid1.Item(ii, 3).ToString = "مرتجع مبيع نقدي" Then
                 number = DataGrid1.Item(ii, 4).ToString
                 Dim y As New Form176
                 y.Show()
