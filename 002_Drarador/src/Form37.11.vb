@@ -245,6 +245,9 @@ Partial Public Class Form37
                     End If
 
                 End If
+                ' Column8 keeps the discount as an amount, as a scanned line has it, so tut's
+                ' Column7 - Column8 gives the same net price.
+                DataGridView1.Rows(uu).Cells("Column8").Value = CDbl((Val(DataGridView1.Rows(uu).Cells("Column7").Value) - Val(DataGridView1.Rows(uu).Cells("Column9").Value)).ToString(countn))
                 ajmal = Val(DataGridView1.Rows(uu).Cells("Column9").Value) * Val(DataGridView1.Rows(uu).Cells("Column3").Value)
                 DataGridView1.Rows(uu).Cells("Column10").Value = CDbl(ajmal.ToString(countn))
             End If
