@@ -30,23 +30,25 @@ Partial Public Class Form37
                 ' Each pole display port, COM2 to COM6 at 9600 baud 8N1, gets its own Try. A
                 ' missing or busy port is skipped without stopping the other displays or the bill
                 ' reset.
-                Dim COMPORT2 = New System.IO.Ports.SerialPort("COM2", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+                Using COMPORT2 As New System.IO.Ports.SerialPort("COM2", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
                 COMPORT2.Open() ' Open the serial communications 6port.'
                 COMPORT2.Write(Convert.ToString(ChrW(12))) ' Clear the display panel'
                 COMPORT2.WriteLine("Welocme Customer")
                 COMPORT2.Dispose()
                 COMPORT2.Close()
+                End Using
             Catch ex As Exception
 
             End Try
             Try
 
-                Dim COMPORT2 = New System.IO.Ports.SerialPort("COM3", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+                Using COMPORT2 As New System.IO.Ports.SerialPort("COM3", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
                 COMPORT2.Open() ' Open the serial communications 6port.'
                 COMPORT2.Write(Convert.ToString(ChrW(12))) ' Clear the display panel'
                 COMPORT2.WriteLine("Welocme Customer")
                 COMPORT2.Dispose()
                 COMPORT2.Close()
+                End Using
             Catch ex As Exception
 
             End Try
@@ -54,34 +56,37 @@ Partial Public Class Form37
             Try
 
 
-                Dim COMPORT2 = New System.IO.Ports.SerialPort("COM4", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+                Using COMPORT2 As New System.IO.Ports.SerialPort("COM4", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
                 COMPORT2.Open() ' Open the serial communications 6port.'
                 COMPORT2.Write(Convert.ToString(ChrW(12))) ' Clear the display panel'
                 COMPORT2.WriteLine("Welocme Customer")
                 COMPORT2.Dispose()
                 COMPORT2.Close()
+                End Using
             Catch ex As Exception
 
             End Try
             Try
 
-                Dim COMPORT2 = New System.IO.Ports.SerialPort("COM5", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+                Using COMPORT2 As New System.IO.Ports.SerialPort("COM5", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
                 COMPORT2.Open() ' Open the serial communications 6port.'
                 COMPORT2.Write(Convert.ToString(ChrW(12))) ' Clear the display panel'
                 COMPORT2.WriteLine("Welocme Customer")
                 COMPORT2.Dispose()
                 COMPORT2.Close()
+                End Using
             Catch ex As Exception
 
             End Try
             Try
 
-                Dim COMPORT2 = New System.IO.Ports.SerialPort("COM6", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+                Using COMPORT2 As New System.IO.Ports.SerialPort("COM6", 9600, System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
                 COMPORT2.Open() ' Open the serial communications 6port.'
                 COMPORT2.Write(Convert.ToString(ChrW(12))) ' Clear the display panel'
                 COMPORT2.WriteLine("Welocme Customer")
                 COMPORT2.Dispose()
                 COMPORT2.Close()
+                End Using
             Catch ex As Exception
 
             End Try
