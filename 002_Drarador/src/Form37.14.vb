@@ -282,12 +282,12 @@ Partial Public Class Form37
                     DataGridView1.Rows(0).Cells("Column17").Value = ""
                     ' mchek 4 takes its value from chk_tajmeee, mchek 5 a fixed 100000, and any
                     ' other mchek the row's trem34.
-                    If data_row1("mchek") = "4" Then
-                        DataGridView1.Rows(0).Cells("Column14").Value = chk_tajmeee(data_row1("mnumber"))
-                    ElseIf data_row1("mchek") = "5" Then
+                    If data_row3("mchek") = "4" Then
+                        DataGridView1.Rows(0).Cells("Column14").Value = chk_tajmeee(data_row3("mnumber"))
+                    ElseIf data_row3("mchek") = "5" Then
                         DataGridView1.Rows(0).Cells("Column14").Value = 100000
                     Else
-                        DataGridView1.Rows(0).Cells("Column14").Value = data_row1("trem34")
+                        DataGridView1.Rows(0).Cells("Column14").Value = data_row3("trem34")
                     End If
 
                     ' close_lan 1 and 3 show mname from Column2, and 2 shows trem1 from Column15.
@@ -519,13 +519,14 @@ Partial Public Class Form37
                         DataGridView1.Rows(cr11 + 1).Cells("Column8").Value = CDbl(DataGridView1.Rows(cr11 + 1).Cells("Column7").Value - DataGridView1.Rows(cr11 + 1).Cells("Column9").Value)
 
                     End If
+                    DataGridView1.Rows(cr11 + 1).Cells("Column25").Value = data_row3("pro6")
                     DataGridView1.Rows(cr11 + 1).Cells("Column17").Value = ""
-                    If data_row1("mchek") = "4" Then
-                        DataGridView1.Rows(cr11 + 1).Cells("Column14").Value = chk_tajmeee(data_row1("mnumber"))
-                    ElseIf data_row1("mchek") = "5" Then
+                    If data_row3("mchek") = "4" Then
+                        DataGridView1.Rows(cr11 + 1).Cells("Column14").Value = chk_tajmeee(data_row3("mnumber"))
+                    ElseIf data_row3("mchek") = "5" Then
                         DataGridView1.Rows(cr11 + 1).Cells("Column14").Value = 100000
                     Else
-                        DataGridView1.Rows(cr11 + 1).Cells("Column14").Value = data_row1("trem34")
+                        DataGridView1.Rows(cr11 + 1).Cells("Column14").Value = data_row3("trem34")
                     End If
                     If close_lan = "1" Then
                         Me.Label23.Text = DataGridView1.Rows(cr11 + 1).Cells("Column2").Value
