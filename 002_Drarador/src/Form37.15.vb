@@ -95,6 +95,8 @@ Partial Public Class Form37
                     Else
                         ' A component with no stock sets the result to 0.
                         taj = 0
+                        m22 = 0
+                        m35 = 2
                     End If
                 Next
             Else
@@ -237,77 +239,6 @@ Partial Public Class Form37
         ' own Try so that an absent or busy port is skipped without stopping the rest, and errors
         ' are ignored.
         My.Computer.Audio.Play(pp1 & "beep-08b.wav", AudioPlayMode.Background)
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            ' The displays get Label20 as it stands before TextBox5 is updated below.
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '===============================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '===============================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM7", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM8", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
         If Label25.Text.Trim <> "" Then
             ' Setting TextBox5.Text raises TextChanged, which runs tut(). The call below also runs
             ' it when nothing was keyed.
@@ -317,6 +248,98 @@ Partial Public Class Form37
         ' This turns on the underpayment warning in TextBox5_Leave.
         pross01 = 1
         tut()
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                ' The displays get Label20 as recalculated above.
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '===============================
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '===============================
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM7", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Dim my_port As Object = New System.IO.Ports.SerialPort("COM8", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            Try
+                my_port.Write(Convert.ToString(Chr(12)))
+                my_port.WriteLine("Change : " & Label20.Text.Trim)
+            Finally
+                my_port.Dispose()
+                my_port.Close()
+            End Try
+        Catch ex As Exception
+        End Try
+        '========================================================================
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
