@@ -14,7 +14,7 @@ Partial Public Class Form37
 
             ' Each port is opened in its own Try, so a missing or busy port is skipped silently
             ' and the remaining ports are still written to.
-            Dim serialPort As Object = New SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             ' Each display is sent control character &HC before the amount lines.
             serialPort.Write(Convert.ToString(Chr(&HC)))
@@ -23,11 +23,12 @@ Partial Public Class Form37
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -35,11 +36,12 @@ Partial Public Class Form37
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -47,11 +49,12 @@ Partial Public Class Form37
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -59,11 +62,12 @@ Partial Public Class Form37
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -71,15 +75,16 @@ Partial Public Class Form37
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
 
-        ' Needs a current row; this line is outside any Try, so an empty grid raises here.
-        Dim i As Integer = DataGridView1.CurrentRow.Index.ToString
+        ' Without a current row i is -1 and the pending note is not applied.
+        Dim i As Integer = If(DataGridView1.CurrentRow Is Nothing, -1, DataGridView1.CurrentRow.Index)
 
         ' The pending note is applied only when one exists, then cleared so it is not applied to a
         ' later row.
-        If Label25.Text.Trim <> "" Then
+        If Label25.Text.Trim <> "" AndAlso i >= 0 Then
             DataGridView1.Rows(i).Cells("Column3").Value = Label25.Text
             Label25.Text = ""
             TextBox1.Text = ""
