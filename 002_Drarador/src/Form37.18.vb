@@ -334,12 +334,14 @@ Partial Public Class Form37
                 End If
 55:
             Next
-            ' Every bill2 row with this number is selected, with no branch or orderz filter, and
+            ' The bill2 rows with this number, branch and orderz are selected, and
             ' each gets the same gprof and perprof. For example, sm_pro 50 on Label13 400 gives
             ' 12.50. A zero total gives 0.
-            strSQL19 = "select * from bill2 where bnumber = @bnumber "
+            strSQL19 = "select * from bill2 where bnumber = @bnumber and bill40 = @bill40 and orderz = @orderz and bill31='2'"
             data_adapter19 = New SqlDataAdapter(strSQL19, CSUD)
             data_adapter19.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(now_number_bill67))
+            data_adapter19.SelectCommand.Parameters.AddWithValue("@bill40", ToolStripComboBox1.Text)
+            data_adapter19.SelectCommand.Parameters.AddWithValue("@orderz", If(old_orderz, ""))
             data_set19 = New DataSet()
             data_adapter19.Fill(data_set19)
             kk19 = data_set19.Tables(0).Rows.Count - 1
@@ -352,7 +354,7 @@ Partial Public Class Form37
             ' total 400 × 3.75 = 1500. Val gives 0 for non-numeric rate text, while CDbl on an
             ' empty label throws.
             Dim aldawe_sum_dis As Decimal = CDbl(Label13.Text) * Val(TextBox3.Text.Trim)
-            Dim aldawe_sum_dis_unit As Decimal = CDbl(Label17.Text) * Val(TextBox3.Text.Trim)
+            Dim aldawe_sum_dis_unit As Decimal = If(Label17.Text = "", 0, CDbl(Label17.Text)) * Val(TextBox3.Text.Trim)
             Dim aldawe_sum_unit2 As Decimal = CDbl(Label53.Text) * Val(TextBox3.Text.Trim)
             Dim aldawe_sum_unit3 As Decimal = CDbl(Label3.Text) * Val(TextBox3.Text.Trim)
             Dim aldawe_sum_tra As Decimal = CDbl(Label49.Text) * Val(TextBox3.Text.Trim)
@@ -399,8 +401,8 @@ Partial Public Class Form37
                         End If
                     Else : per_ss = "0"
                     End If
-                    ' The commission is multiplied by the TextBox3 rate after it is computed.
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
+                    ' The commission is taken from the converted amount, so it is already in local
+                    ' currency.
 
                     If per_ss > 0 Then
                         insert_record1(bank1_acc, "0", per_ss, per_acc1, cus_card2, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
@@ -421,10 +423,9 @@ Partial Public Class Form37
                         End If
                     Else : per_ss = "0"
                     End If
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
                     If per_ss > 0 Then
-                        insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card2, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "2", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
-                        insert_record1(bank2_Commission, per_ss, "0", cus_card2, cus_card1, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", per_ss, 0, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "2", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
+                        insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card2, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
+                        insert_record1(bank2_Commission, per_ss, "0", cus_card2, cus_card1, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", per_ss, 0, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
                         insert_record9("daily", per_ss, "0", per_acc2, decl, datese, KIND_A & " " & now_number_bill67, KIND_A, ToolStripLabel3.Text, "1", 0, old_orderz, 0, 0, 0, "", per_ss, 0, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, now_number_bill67, datese, ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "1", "", "", "", "", "", "", "")
                         insert_record9("daily", "0", per_ss, card_acc2, decl, datese, KIND_A & " " & now_number_bill67, KIND_A, ToolStripLabel3.Text, "1", 0, old_orderz, 0, 0, 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, now_number_bill67, datese, ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "1", "", "", "", "", "", "", "")
                     End If
@@ -441,7 +442,6 @@ Partial Public Class Form37
                         End If
                     Else : per_ss = "0"
                     End If
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
                     If per_ss > 0 Then
                         insert_record1(bank3_acc, "0", per_ss, per_acc3, cus_card2, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
                         insert_record1(bank3_Commission, per_ss, "0", cus_card2, cus_card1, datese, now_number_bill67, KIND_A, "", 0, old_orderz, 0, "", 0, "", per_ss, 0, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
@@ -465,7 +465,7 @@ Partial Public Class Form37
             End If
             ' net1 is profit less header discount, and per is its share of the total. For example,
             ' 50 − 10 = 40 on 400 gives 10.00.
-            net1 = sm_pro - CDbl(Label17.Text)
+            net1 = sm_pro - If(Label17.Text = "", 0, CDbl(Label17.Text))
             If CDbl(Label13.Text) = 0 Then per = 0 Else per = net1 * 100 / CDbl(Label13.Text.Trim)
             per = Format(per, "N2")
             If ButtonX1.Text = "تطبيقات" Then
