@@ -17,9 +17,9 @@ Partial Public Class Form37
     End Sub
 
     Private Sub Label13_TextChanged(sender As Object, e As EventArgs) Handles Label13.TextChanged
-        ' CDbl rejects empty or non-numeric text, and this handler has no Try, so the three
-        ' payment boxes must hold numbers.
-        If Me.SwitchButton1.Value = True AndAlso (Val(CDbl(Me.TextBox25.Text.Trim())) = 0 And Val(CDbl(Me.TextBox27.Text.Trim())) = 0 And Val(CDbl(Me.TextBox29.Text.Trim())) = 0) Then
+        ' Val reads empty or non-numeric text in the three payment boxes as zero, since this
+        ' handler has no Try.
+        If Me.SwitchButton1.Value = True AndAlso (Val(Me.TextBox25.Text.Trim()) = 0 And Val(Me.TextBox27.Text.Trim()) = 0 And Val(Me.TextBox29.Text.Trim()) = 0) Then
             ' The first payment box gets the full due amount only while the switch is on and the
             ' other three boxes are zero. Its own handler then recomputes the change.
             Me.TextBox22.Text = Val(CDbl(Me.Label13.Text))
@@ -161,6 +161,16 @@ Partial Public Class Form37
             data_set5 = New DataSet
             data_adapter5.Fill(data_set5)
             kk5 = data_set5.Tables(0).Rows.Count - 1
+            Label82.Visible = False
+            Label87.Visible = False
+            Label83.Visible = False
+            Label88.Visible = False
+            Label84.Visible = False
+            Label89.Visible = False
+            Label85.Visible = False
+            Label90.Visible = False
+            Label86.Visible = False
+            Label94.Visible = False
             If kk5 >= 0 Then
                 ' Sizes and prices come from the last extra row in serial order. The buttons below
                 ' use every row.
@@ -322,7 +332,7 @@ Partial Public Class Form37
                                 yb = th
                             Else
 
-                                yb = (bas148 + th) * (row_b - 1) + th
+                                yb = (bas148 * 1.5 + th) * (row_b - 1) + th
 
                             End If
 
@@ -336,9 +346,9 @@ Partial Public Class Form37
                         row_b = row_b + 1
                         emp_X = pw
                         emp_X = emp_X - (th + bas147 + th)
-                        ' Rows step by bas148 + th. With bas148 = 30 and th = 10, row 2 starts at
-                        ' y = 50.
-                        yb = (bas148 + th) * (row_b - 1) + th
+                        ' Rows step by bas148 * 1.5 + th. With bas148 = 30 and th = 10, row 2 starts at
+                        ' y = 65.
+                        yb = (bas148 * 1.5 + th) * (row_b - 1) + th
                         xb = th
                         xxb = th + bas147 + th
                     End If
@@ -376,7 +386,10 @@ Partial Public Class Form37
             ' The panel is left disabled after every opening.
             PanelEx10.Enabled = False
         Catch ex As Exception
-
+            If GroupPanel2.Visible Then
+                ButtonX19_Click(sender, e)
+                MsgBox(ex.Message, +MsgBoxStyle.Exclamation, "تنبيه")
+            End If
         End Try
 
     End Sub
@@ -422,6 +435,7 @@ Partial Public Class Form37
         TextBox13_TextChanged(sender, e)
     End Sub
     Public Sub ClickButton5(sender As Object, e As EventArgs) Handles Me.Click
+        If Not TypeOf sender Is Button Then Exit Sub
         Dim Str9 As String
         Dim name_part As String
         Try
