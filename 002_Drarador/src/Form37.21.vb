@@ -240,13 +240,13 @@ Partial Public Class Form37
                 str_other_info = Val(data_row21("bnumber"))
                 Dim font_name_f As New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
                 Dim str_format_inf As New StringFormat
-                str_format_ina.Alignment = StringAlignment.Far
+                str_format_inf.Alignment = StringAlignment.Far
                 gf.DrawString(str_other_info, font_name_f, Brushes.Black, New RectangleF(38, yi, 19, 6), str_format_inf)
 
                 str_other_info = ":رقم الفاتورة"
                 Dim font_name_p As New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
                 Dim str_format_inp As New StringFormat
-                str_format_in1.Alignment = StringAlignment.Far
+                str_format_inp.Alignment = StringAlignment.Far
                 gf.DrawString(str_other_info, font_name_p, Brushes.Black, New RectangleF(54, yi, 18, 6), str_format_inp)
                 yi = yi + 6
                 '****************************************************************************************
@@ -533,7 +533,7 @@ Partial Public Class Form37
                         xc = yc
                     End If
                     '*******************************************************
-                    substr_c = CStr(data_row21("ppu1")).ToString.Length * 1.8
+                    substr_c = CStr(If(close_lan = "2", data_row21("bill12"), data_row21("ppu1"))).ToString.Length * 1.8
                     ' A name only counts as wrapping once the estimate reaches the column width
                     ' bas206 plus 4 mm. voi1 is then the number of lines, and gr is the height
                     ' added beyond one row. Example: estimate 54, bas206 = 25, height_h = 6. Since
