@@ -831,7 +831,7 @@ Partial Public Class Form37
 
             Next
             ' k still points at the top of the last item row here, not its bottom.
-            k = k + x + x
+            k = k + xxxx
 
             left_m = i
 
