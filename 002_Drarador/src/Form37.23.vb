@@ -44,6 +44,9 @@ Partial Public Class Form37
             data_set89 = New DataSet
             data_adapter89.Fill(data_set89)
             kk89 = data_set89.Tables(0).Rows.Count - 1
+            If kk89 < 0 Then
+                Exit Sub
+            End If
             Dim mat, samt, qa As String
             If kk89 >= 0 Then
                 data_row89 = data_set89.Tables(0).Rows(kk89)
