@@ -94,6 +94,8 @@ Partial Public Class Form37
             ' Fixed upper bound for the item loop below.
             Dim LL As Integer = kk21
 
+            data_row21 = data_set21.Tables(0).Rows(0)
+
             intY = ii
 
             ' The shop title is printed only when bas218 is non-empty. bas228 = "1" chooses bold.
@@ -498,6 +500,8 @@ Partial Public Class Form37
 
             sf_c.Alignment = StringAlignment.Center
 
+            Dim pen_cell As Pen = If(bas204 = "1", New Pen(Color.Black, CSng(bas239)), Nothing)
+
             ' Every row draws one table line. The first pass also draws the header above it.
             For jj As Integer = 0 To LL
 
@@ -545,7 +549,7 @@ Partial Public Class Form37
 
                         If bas204 = "1" Then
 
-                            e.Graphics.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(intX, intY, width, diff))
+                            e.Graphics.DrawRectangle(pen_cell, New Rectangle(intX, intY, width, diff))
 
                             e.Graphics.DrawString(str, font_z, Brushes.Black, New RectangleF(intX, intY + 1, width, diff), sf_c)
 
@@ -582,7 +586,7 @@ Partial Public Class Form37
 
                         If bas204 = "1" Then
 
-                            e.Graphics.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(intX, intY, width, diff))
+                            e.Graphics.DrawRectangle(pen_cell, New Rectangle(intX, intY, width, diff))
 
                             e.Graphics.DrawString(str, font_z, Brushes.Black, New RectangleF(intX, intY + 1, width, diff), sf_c)
 
@@ -654,7 +658,7 @@ Partial Public Class Form37
                     ' border includes the extra wrap height.
                     If bas204 = "1" Then
 
-                        e.Graphics.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(intX, intY, width, diff + result))
+                        e.Graphics.DrawRectangle(pen_cell, New Rectangle(intX, intY, width, diff + result))
 
                     End If
 
@@ -693,7 +697,7 @@ Partial Public Class Form37
 
                     If bas204 = "1" Then
 
-                        e.Graphics.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(intX, intY, width, diff + result))
+                        e.Graphics.DrawRectangle(pen_cell, New Rectangle(intX, intY, width, diff + result))
 
                     End If
 
@@ -712,6 +716,14 @@ Partial Public Class Form37
                 End If
 
             Next
+
+            If pen_cell IsNot Nothing Then pen_cell.Dispose()
+
+            font_x.Dispose()
+
+            font_y.Dispose()
+
+            font_z.Dispose()
 
         Catch ex As Exception
 
