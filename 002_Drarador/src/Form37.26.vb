@@ -476,7 +476,7 @@ Partial Public Class Form37
                 ' ki is an Integer, so each product is rounded. For bas233 of 12 or more, the raw
                 ' character count is used.
                 ki = CStr(data_row21.Item("ppu1")).ToString.Length
-                If bas233 <= 10 Then
+                If bas233 <= 9 Then
                     ki = ki * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     ki = ki * 1.6
