@@ -252,9 +252,9 @@ Partial Public Class Form37
             G.DrawString(str, fon13, Brushes.Black, New System.Drawing.RectangleF(51, y, 20, 6), sfr13)
 
             y = y + 6
-            ' Only the Arabic value of bill84 enables the table/section line. An English "Dine in"
-            ' row skips it and the extra 8 mm.
-            If data_row21.Item("bill84") = "محلي" Then
+            ' Either spelling of the dine-in value of bill84 enables the table/section line and
+            ' the extra 8 mm.
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
 
                 str = Val(data_row21.Item("bill94"))
                 Dim fon111 As Font = New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
@@ -397,6 +397,13 @@ Partial Public Class Form37
                     End If
 
                     If bas202 = "1" Then
+                        If close_lan = "1" Then
+                            str = "اجمالي"
+                        ElseIf close_lan = "2" Then
+                            str = "Total"
+                        ElseIf close_lan = "3" Then
+                            str = "اجمالي"
+                        End If
                         width = bas215
                         If bas204 = "1" Then
                             G.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(y1, x, width, height * 2))
@@ -580,13 +587,14 @@ Partial Public Class Form37
                     y1 = x1
                 End If
 
-                ' The wrap estimate scales the character count of ppu1 by a per-size factor, so
-                ' the result stands in for a width in millimetres. A size of 10 or less uses 1.3,
-                ' and a size from above 10 up to but not including 12 uses 1.83. At 12 points or
-                ' more no branch matches, and the raw length is used. Assigning the Double back to
-                ' an Integer rounds it to the nearest whole number.
-                namelen = CStr(data_row21.Item("ppu1")).ToString.Length
-                If bas233 <= 10 Then
+                ' The wrap estimate scales the character count of the printed name (bill12 for
+                ' close_lan "2", otherwise ppu1) by a per-size factor, so the result stands in for
+                ' a width in millimetres. A size of 9 or less uses 1.3, above 9 and below 10 uses
+                ' 1.6, and from 10 up to but not including 12 uses 1.83. At 12 points or more no
+                ' branch matches, and the raw length is used. Assigning the Double back to an
+                ' Integer rounds it to the nearest whole number.
+                namelen = CStr(If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))).Length
+                If bas233 <= 9 Then
                     namelen = namelen * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     namelen = namelen * 1.6
@@ -770,8 +778,7 @@ Partial Public Class Form37
 
                     y1 = y1 + width
                 End If
-                ' The printed name follows close_lan, but the wrap height above is always
-                ' estimated from ppu1.
+                ' The printed name follows close_lan, as the wrap height above does.
                 If bas193 = "1" Then
                     If close_lan = "1" Then
                         str = data_row21.Item("ppu1")
