@@ -297,9 +297,9 @@ Partial Public Class Form37
 
             pqr = pqr + 6
 
-            ' The table and section line is printed only when bill84 equals the Arabic dine-in
-            ' value. pqr then moves 8 mm, with 2 mm as a gap before the payment line.
-            If data_row21("bill84") = "محلي" Then
+            ' The table and section line is printed only when bill84 equals the Arabic or English
+            ' dine-in value. pqr then moves 8 mm, with 2 mm as a gap before the payment line.
+            If data_row21("bill84") = "محلي" Or data_row21("bill84") = "Dine in" Then
                 str = Val(data_row21("bill94"))
                 Dim font_item_small34 As New System.Drawing.Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
                 Dim sf112 As New System.Drawing.StringFormat
@@ -786,7 +786,7 @@ Partial Public Class Form37
                     Dim w As Integer = bas211
 
                     If bas204 = "1" Then
-                        g.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(pqr2, pqr, w, rowheigth + sum1))
+                        g.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(pqr2, pqr, w, rowheigth + rowheigth + sum1))
                     End If
 
 
@@ -821,7 +821,7 @@ Partial Public Class Form37
                     str = data_row21("bill2")
                     Dim w As Integer = bas209
                     If bas204 = "1" Then
-                        g.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(pqr2, pqr, w, rowheigth + sum1))
+                        g.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(pqr2, pqr, w, rowheigth + rowheigth + sum1))
                     End If
 
                     If bas234 = "1" Then
