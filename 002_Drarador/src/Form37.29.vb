@@ -306,9 +306,9 @@ Partial Public Class Form37
             G.DrawString(serv, myFont101201, Brushes.Black, New RectangleF(51, y11, 20, 6), sfv20241)
 
             y11 = y11 + 6
-            ' The table and section line is printed only when bill84 holds the Arabic dine-in
-            ' value. An order stored as "Dine in" skips it.
-            If data_row21.Item("bill84") = "محلي" Then
+            ' The table and section line is printed only when bill84 holds the dine-in value,
+            ' stored with either the Arabic or the English name.
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
 
                 serv = Val(data_row21.Item("bill94"))
                 Dim myFont1025 As New System.Drawing.Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
