@@ -14,46 +14,61 @@ Partial Public Class Form37
         Try
             Dim MyPort As Object = New IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            MyPort.Write(Convert.ToString(Chr(12)))
-            MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            MyPort.Dispose()
-            MyPort.Close()
+            Try
+                MyPort.Write(Convert.ToString(Chr(12)))
+                MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            Finally
+                MyPort.Dispose()
+                MyPort.Close()
+            End Try
         Catch ex As Exception
         End Try
         Try
             Dim MyPort As Object = New IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            MyPort.Write(Convert.ToString(Chr(12)))
-            MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            MyPort.Dispose()
-            MyPort.Close()
+            Try
+                MyPort.Write(Convert.ToString(Chr(12)))
+                MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            Finally
+                MyPort.Dispose()
+                MyPort.Close()
+            End Try
         Catch ex As Exception
         End Try
         Try
             Dim MyPort As Object = New IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            MyPort.Write(Convert.ToString(Chr(12)))
-            MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            MyPort.Dispose()
-            MyPort.Close()
+            Try
+                MyPort.Write(Convert.ToString(Chr(12)))
+                MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            Finally
+                MyPort.Dispose()
+                MyPort.Close()
+            End Try
         Catch ex As Exception
         End Try
         Try
             Dim MyPort As Object = New IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            MyPort.Write(Convert.ToString(Chr(12)))
-            MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            MyPort.Dispose()
-            MyPort.Close()
+            Try
+                MyPort.Write(Convert.ToString(Chr(12)))
+                MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            Finally
+                MyPort.Dispose()
+                MyPort.Close()
+            End Try
         Catch ex As Exception
         End Try
         Try
             Dim MyPort As Object = New IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            MyPort.Write(Convert.ToString(Chr(12)))
-            MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            MyPort.Dispose()
-            MyPort.Close()
+            Try
+                MyPort.Write(Convert.ToString(Chr(12)))
+                MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            Finally
+                MyPort.Dispose()
+                MyPort.Close()
+            End Try
         Catch ex As Exception
         End Try
     End Sub
@@ -128,7 +143,7 @@ Partial Public Class Form37
         TextBox10.SelectAll()
     End Sub
     Private Sub TextBox10_TextChanged(sender As Object, e As EventArgs) Handles TextBox10.TextChanged
-        ' Any failure, such as a missing column or a non-numeric cell, ends the pass silently, and
+        ' Any failure, such as a missing column, ends the pass silently, and
         ' later rows are not updated.
         Try
             Try
@@ -143,12 +158,12 @@ Partial Public Class Form37
                 For i As Integer = 0 To cr11
                     Dim vat As Decimal = New Decimal(Val(TextBox10.Text.Trim))
                     ' Example: Column25 = 200 at 15% gives cou = 200 * 15 / 100 = 30.
-                    Dim cou As Decimal = (DataGridView1.Rows(i).Cells("Column25").Value * vat) / 100
+                    Dim cou As Decimal = (Val(Convert.ToString(DataGridView1.Rows(i).Cells("Column25").Value)) * vat) / 100
                     ' Mode "1" cuts the price itself: Column20 = 200 - 30 = 170, and Column22 =
                     ' 170 * Column3.
                     If bas191 = "1" Then
                         DataGridView1.Rows(i).Cells("Column20").Value =
-                        Val(DataGridView1.Rows(i).Cells("Column25").Value) -
+                        Val(Convert.ToString(DataGridView1.Rows(i).Cells("Column25").Value)) -
                         cou.ToString(countn)
                         DataGridView1.Rows(i).Cells("Column22").Value = Val(DataGridView1.Rows(i).Cells("Column20").Value) * Val(DataGridView1.Rows(i).Cells("Column3").Value)
                     ElseIf bas191 = "2" Then
