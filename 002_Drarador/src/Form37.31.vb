@@ -131,9 +131,9 @@ Partial Public Class Form37
             Format11.Alignment = StringAlignment.Center
             g.DrawString("فاتورة استلام مبلغ التوصيل", font0, Brushes.Black, New RectangleF(2.5, k, 70, 7), Format11)
             k = k + 7
-            ' The header fields read data_row21 as it stands on entry. The loop below is what
-            ' first assigns it from data_set21, so on entry it must already hold a row of this
-            ' bill. Val keeps only the leading number: "0012" prints as 12.
+            ' The header fields read the bill's first row. Val keeps only the leading number:
+            ' "0012" prints as 12.
+            data_row21 = data_set21.Tables(0).Rows(0)
             Dim ord As String = Val(data_row21.Item("bill83"))
             Dim st10 As String
 
@@ -278,7 +278,7 @@ Partial Public Class Form37
             g.DrawString(st10, font5, System.Drawing.Brushes.Black, New RectangleF(51, k, 20, 6), Format7a)
             k = k + 6
 
-            If data_row21.Item("bill84") = "محلي" Then
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
                 st10 = Val(data_row21.Item("bill94"))
                 Dim font110 As Font = New Drawing.Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
                 Dim Format110 As New StringFormat
@@ -585,17 +585,19 @@ Partial Public Class Form37
                 End If
                 Dim count As Integer
 
-                ' ppu1 is taken as text; its length drives the row-height estimate below.
-                qur120 = data_row21.Item("ppu1")
+                ' The name field that is printed (bill12 for close_lan "2", otherwise ppu1) is
+                ' taken as text; its length drives the row-height estimate below.
+                qur120 = If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))
                 count = qur120.ToString.Length
 
 
 
                 ' The name's character count is scaled into an approximate width so it can be
-                ' compared with the name column width bas206. Sizes up to 10 use 1.3, sizes above
-                ' 10 and below 12 use 1.83, and sizes of 12 or more use the raw count. count is an
-                ' Integer, so each product is rounded: 30 characters at size 9 give 39.
-                If bas233 <= 10 Then
+                ' compared with the name column width bas206. Sizes up to 9 use 1.3, above 9 and
+                ' below 10 use 1.6, from 10 to below 12 use 1.83, and sizes of 12 or more use the
+                ' raw count. count is an Integer, so each product is rounded: 30 characters at
+                ' size 9 give 39.
+                If bas233 <= 9 Then
                     count = count * 1.3
                 Else
                     If bas233 > 9 And bas233 < 10 Then
