@@ -404,15 +404,16 @@ Partial Public Class Form37
 
                     Dim discr_length As Integer
 
-                    ' The wrap estimate is based on the item name's length in characters.
-                    discr_length = data_row21.Item("taa03").ToString.Length
+                    ' The wrap estimate is based on the length in characters of the name that the
+                    ' name cell prints, taa04.
+                    discr_length = data_row21.Item("taa04").ToString.Length
 
                     ' Turns the character count into an estimated width in millimetres for font
-                    ' size bas233. Any size up to 10 takes this first branch (×1.3), sizes above
-                    ' 10 and below 12 take ×1.83, and 12 or more keep the raw count. Storing the
+                    ' size bas233. Sizes up to 9 take ×1.3, above 9 and below 10 ×1.6, 10 and
+                    ' below 12 ×1.83, and 12 or more keep the raw count. Storing the
                     ' result back in an Integer rounds halves to even, so 25 characters at size 9
                     ' give 32.5, stored as 32.
-                    If bas233 <= 10 Then
+                    If bas233 <= 9 Then
                         discr_length = discr_length * 1.3
                     ElseIf bas233 > 9 And bas233 < 10 Then
 
@@ -430,11 +431,11 @@ Partial Public Class Form37
 
                     Dim num_row As Decimal
 
-                    ' Works out how many lines the name needs by dividing by bas206 alone. The
-                    ' name cell drawn below is bas206 + bas215 + bas214 wide. For example, a width
-                    ' of 32 with bas206 = 20 gives 1.6, which rounds up to 2 lines.
-                    If discr_width > bas206 Then
-                        num_row = discr_width / bas206
+                    ' Works out how many lines the name needs by dividing by the name cell width,
+                    ' bas206 + bas215 + bas214. For example, a width
+                    ' of 32 with a 20 mm cell gives 1.6, which rounds up to 2 lines.
+                    If discr_width > Val(bas206) + Val(bas215) + Val(bas214) Then
+                        num_row = discr_width / (Val(bas206) + Val(bas215) + Val(bas214))
                         num_row = Math.Ceiling(num_row)
 
 
@@ -841,9 +842,9 @@ Partial Public Class Form37
 
 
                 y2 = y2 + 6
-                ' The table and section line prints only when bill84 is exactly this value. The
-                ' section values tested for the icon do not match here, so they skip it.
-                If data_row21.Item("bill84") = "محلي" Then
+                ' The table and section line prints for dine-in orders, including the singles
+                ' and family section values tested for the icon.
+                If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Or data_row21.Item("bill84") = "محلي افراد" Or data_row21.Item("bill84") = "Singles section" Or data_row21.Item("bill84") = "محلي عوائل" Or data_row21.Item("bill84") = "Family section" Then
                     ' Val keeps only the leading number of bill94, so "07" prints as 7.
                     stt78 = Val(data_row21.Item("bill94"))
 
@@ -1219,16 +1220,16 @@ Partial Public Class Form37
 
                     Dim discr_length As Integer
 
-                    ' The wrap estimate always measures ppu1, even when close_lan = "2" prints
-                    ' bill12 in the name cell.
-                    discr_length = data_row21.Item("ppu1").ToString.Length
+                    ' The wrap estimate measures the text the name cell prints: bill12 when
+                    ' close_lan = "2", otherwise ppu1.
+                    discr_length = If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1")).ToString.Length
 
                     ' Turns the character count into an estimated width in millimetres for font
-                    ' size bas233. Any size up to 10 takes this first branch (×1.3), sizes above
-                    ' 10 and below 12 take ×1.83, and 12 or more keep the raw count. Storing the
+                    ' size bas233. Sizes up to 9 take ×1.3, above 9 and below 10 ×1.6, 10 and
+                    ' below 12 ×1.83, and 12 or more keep the raw count. Storing the
                     ' result back in an Integer rounds halves to even, so 25 characters at size 9
                     ' give 32.5, stored as 32.
-                    If bas233 <= 10 Then
+                    If bas233 <= 9 Then
                         discr_length = discr_length * 1.3
                     ElseIf bas233 > 9 And bas233 < 10 Then
 
