@@ -636,14 +636,14 @@ Partial Public Class Form37
                         ' tall, so a wrapped name can run into the note line.
                         graphic.DrawString(Name_, myfont_jka34D, Brushes.Black, New RectangleF(x1, long1 + 1 + range1, hait1, range1 + +sp), stringformat_jka35)
                     Else
-                        ' Unlike the bold path, this path reads ppu1 and bill12 in both modes, so
-                        ' open-table rows must also contain these columns.
-                        Name_ = data_row21.Item("ppu1")
+                        ' Like the bold path, this path reads the open-table or saved-bill columns
+                        ' according to the mode.
+                        Name_ = If(opeen_table = "open", data_row21.Item("taa03"), data_row21.Item("ppu1"))
 
 
                         graphic.DrawString(Name_, myfont_jka34, Brushes.Black, New RectangleF(x1, long1 + 1, hait1, range1 + +sp), stringformat_jka35)
 
-                        Name_ = data_row21.Item("bill12")
+                        Name_ = If(opeen_table = "open", data_row21.Item("taa04"), data_row21.Item("bill12"))
 
 
                         graphic.DrawString(Name_, myfont_jka34, Brushes.Black, New RectangleF(x1, long1 + 1 + range1, hait1, range1 + +sp), stringformat_jka35)
