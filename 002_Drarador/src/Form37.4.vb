@@ -10,6 +10,7 @@ Partial Public Class Form37
     ''' writes nothing.
     ''' </summary>
     Private Sub Process2_Exited(ByVal sender As Object, ByVal e As EventArgs) Handles Process2.Exited
+        Dim saved_n As Boolean = False
         Try
 
             ' When demo1 is 1, c_dem("bill2") runs first. If tajw is then "d", GroupBox23 is shown
@@ -63,7 +64,7 @@ Partial Public Class Form37
                 If msg1_67 = 5 Then
                 Else
                     If close_lan = "1" Or close_lan = "3" Then
-                        ' Here the no-payment prompt appears only when the balance in Label13 is
+                        ' Here the no-payment prompt appears only when the bill total in Label3 is
                         ' above zero. Cancel puts focus back on TextBox5 and abandons the save. OK
                         ' goes on to the payment-versus-balance checks.
                         If (Val(TextBox5.Text.Trim) <= 0 And Val(Label3.Text.Trim) > 0) Then
@@ -247,11 +248,12 @@ Partial Public Class Form37
                     MsgBox("عذراً لاتملك صلاحية اضافة فاتورة", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                     Exit Sub
                 End If
-                ' Label34 stays disabled until the end of this branch. If saave or any Print call
-                ' throws, the Catch below runs and Label34 is left disabled.
+                ' Label34 stays disabled until the end of this branch. If saave throws, the Catch
+                ' below runs and Label34 is left disabled; after saave the Catch enables it again.
                 Label34.Enabled = False
                 My.Computer.Audio.Play(pp1 & "Cash.wav", AudioPlayMode.Background)
                 Call saave()
+                saved_n = True
                 ' Stattt is set right after saave so a later run treats this invoice as saved. The
                 ' stock check above is then skipped, since it needs "N", and the time is read back
                 ' from Label30 instead of the clock.
@@ -1114,6 +1116,11 @@ Partial Public Class Form37
             ' Every exception ends here with its message only. Nothing here rolls back steps
             ' already done, including a finished saave.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3066")
+            If saved_n Then
+                boi = "o"
+                old_orderz = orderz
+                Label34.Enabled = True
+            End If
         End Try
     End Sub
 
