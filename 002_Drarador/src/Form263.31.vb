@@ -312,8 +312,6 @@ Partial Public Class Form263
                     graphicsObj41.DrawString(TextBox3.Text.Trim, font114, Brushes.Black, New RectangleF(taa44, taa43, taa41, taa42), drawFormat114)
                 End If
 
-                ' Declared outside the Try so its value stays in scope for the later Try block,
-                ' which reads it.
                 Dim taa427 As String
 
                 ' Blocks wrapped in an empty Try are optional. If a column is missing from
@@ -429,9 +427,9 @@ Partial Public Class Form263
                     Dim drawFormat154a As New StringFormat
                     If taa447 = "1" Then
                         drawFormat154a.Alignment = StringAlignment.Far
-                    ElseIf taa427 = 2 Then
+                    ElseIf taa447 = 2 Then
                         drawFormat154a.Alignment = StringAlignment.Center
-                    ElseIf taa427 = 3 Then
+                    ElseIf taa447 = 3 Then
                         drawFormat154a.Alignment = StringAlignment.Near
                     End If
 
@@ -991,6 +989,7 @@ Partial Public Class Form263
                 taa465 = data_row12("taa465")
                 taa466 = data_row12("taa466")
                 taa467 = data_row12("taa467")
+                taa464a = taa467
                 Dim font1162 As Font = New Font(taa462, taa463, FontStyle.Bold, GraphicsUnit.Point)
                 ' create string format
                 Dim drawFormat1162 As New StringFormat(CType(0, StringFormatFlags), 1)
@@ -1525,7 +1524,7 @@ Partial Public Class Form263
                 ' A page holds taa319 item rows. The range from_row to from_row + row_voice is
                 ' inclusive, which is why 1 is subtracted. Example: taa319 = 20 gives row_voice =
                 ' 19, so the first page prints rows 0 to 19. A taa319 of 1 makes row_voice zero,
-                ' and row_voice is also the divisor of the page count below.
+                ' so each page holds a single row.
                 row_voice = data_row12("taa319") - 1
                 ' font_acc is the height of one item row and font_length the top of the current
                 ' row, both in millimetres. font_length restarts from taa98 on every page, so each
