@@ -111,10 +111,7 @@ Partial Public Class Form263
                 Else
                     text_tnote = ""
                 End If
-                ' The implicit string-to-Decimal conversion throws when TextBox40 is empty or not
-                ' a number. The Catch then shows the message, nothing after this runs, and the
-                ' preview does not open.
-                depka = TextBox40.Text
+                depka = Val(TextBox40.Text)
                 tkdir = Val(Label29.Text.Trim)
                 tkdir = Val(Label29.Text.Trim) + Val(TextBox17.Text.Trim)
                 tkd1 = TextBox17.Text.Trim
