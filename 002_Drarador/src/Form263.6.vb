@@ -75,9 +75,7 @@ Partial Public Class Form263
                 End If
                 If bas18 = 1 Then
                     Discount_Name_Show = "خصم الاقلام"
-                    ' CDec throws on text that is not numeric. The Catch below turns that into a
-                    ' message box.
-                    Discou = CDec(TextBox40.Text)
+                    Discou = Val(TextBox40.Text)
                 Else
                     Discount_Name_Show = ""
                     Discou = 0
