@@ -393,9 +393,8 @@ Partial Public Class Form263
                         ToolStripButton10.Enabled = False
 
                         ' The payment kind matches on either the Arabic payway or the English
-                        ' bill17. For cash and credit, dao is set to "1" before Lod_c4 and stays
-                        ' so until the end of the load, so the guard at the top skips any second
-                        ' run meanwhile.
+                        ' bill17. For cash and credit, dao is set to "1" so that Lod_c4 skips its
+                        ' reload once and sets dao back to "0".
                         If data_row15.Item("payway") = "نقدي" Or data_row15.Item("bill17") = "Cash" Then
                             dao = "1" ' عدم ضرب الاسناد مره ثانيه عند اختيار اي حقل في turn_set
                             Lod_c4()
