@@ -134,9 +134,7 @@ Partial Public Class Form103
                 End If
 
 
-                ' k6 is a Decimal. An empty or non-numeric TextBox40 fails this conversion, and
-                ' the Catch ends the print.
-                k6 = TextBox40.Text
+                k6 = Val(TextBox40.Text)
                 k5 = Val(Label29.Text.Trim)
 
                 ' k5 is the sum passed to Inse_d. Example: Label29 "100" and TextBox17 "15" give
