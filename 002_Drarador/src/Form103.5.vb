@@ -67,11 +67,10 @@ Partial Public Class Form103
                 End If
                 Dim kjor As String
                 Dim d13 As Decimal
-                ' The line discount comes from TextBox40 only when bas18 is "1". In that case the
-                ' box must hold a valid decimal, or CDec throws.
+                ' The line discount comes from TextBox40 only when bas18 is "1".
                 If bas18 = "1" Then
                     kjor = "خصم الاقلام"
-                    d13 = CDec(TextBox40.Text)
+                    d13 = Val(TextBox40.Text)
                 Else
                     kjor = ""
                     d13 = CDec("0")
