@@ -129,9 +129,7 @@ Partial Public Class Form251
                     g4 = ""
                 End If
 
-                ' The implicit conversion to Decimal throws on empty or non-numeric text. That
-                ' stops the whole print in the Catch before any row is written.
-                g6 = TextBox40.Text
+                g6 = Val(TextBox40.Text)
                 i1 = Val(Label29.Text.Trim())
 
                 ' This replaces the value set just above. i1 is Label29 plus TextBox17, so 100 and
