@@ -107,10 +107,7 @@ Partial Public Class form253
                 Else
                     progname = ""
                 End If
-                ' The text is converted to Decimal implicitly. An empty or non-numeric TextBox40
-                ' throws here, after the log entry and the call at 52 have run but before any
-                ' print row is written.
-                ldd22 = TextBox40.Text
+                ldd22 = Val(TextBox40.Text)
                 total3 = Val(Label29.Text.Trim)
 
                 ' Val reads only the leading number of each text, so "1,250" counts as 1 and an
