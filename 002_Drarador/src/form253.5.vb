@@ -111,7 +111,7 @@ Partial Public Class form253
                 If bas18 = "1" Then
 
                     vdate100 = "خصم الاقلام"
-                    vdate12 = TextBox40.Text
+                    vdate12 = Val(TextBox40.Text)
 
                 Else
 
