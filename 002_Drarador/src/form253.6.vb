@@ -102,6 +102,7 @@ Partial Public Class form253
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio")
         End Try
 
     End Sub
