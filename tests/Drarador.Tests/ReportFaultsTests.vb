@@ -283,4 +283,34 @@ Public Class ReportFaultsTests
             timer.Dispose()
         End Sub
     End Class
+
+    ' Invoices > sales invoice with the discount typed (bas738 "2", as Form72 saves it) and its discount box (TextBox40)
+    ' left empty, saved, brought back and printed: the print goes through to the preview (it read the empty box as a
+    ' Decimal and stopped on 'Conversion from string "" to type 'Decimal'').
+    <Fact>
+    Public Sub ASalesInvoiceWithAnEmptyDiscountPrints()
+        Dim f = Prepare()
+        Dim was = bas738
+        bas738 = "2"
+        Try
+            WithScreens(Sub(boxes)
+                            Dim invoice = Opened("Form263", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0402"))
+                            Ctl(Of ComboBox)(invoice, "ComboBox1").SelectedItem = "نقدي"
+                            Dim grid = Ctl(Of DataGridView)(invoice, "DataGridView1")
+                            Edit(grid, 0, "Column1", "R37")
+                            Edit(grid, 0, "Column3", "5")
+                            Ctl(Of TextBox)(invoice, "TextBox40").Text = ""
+                            ProgramFixture.SaveSaleWithoutStock(invoice)
+                            Dim number = Rows("select bnumber from bill2 where material = 'Ink37  -R37' order by serial desc")(0)(0)
+                            Tool(invoice, "ToolStripTextBox1").Text = CStr(Val(number))
+                            boxes.Texts.Clear()
+                            Using New PrintDialogs
+                                Opened("Form76", Sub() Tool(invoice, "ToolStripButton14").PerformClick())
+                            End Using
+                            Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("Conversion"))
+                        End Sub)
+        Finally
+            bas738 = was
+        End Try
+    End Sub
 End Class
