@@ -8,9 +8,8 @@ Partial Public Class Form30
     ''' </summary>
     Private Sub Button302_Click(sender As Object, e As EventArgs) Handles Button302.Click
         Try
-            ' Only one style value goes into the dialog. When several buttons are gold, Bold wins
-            ' over Italic and Italic over Underline, so Bold and Italic both gold seeds a plain
-            ' Bold font.
+            ' Every gold button adds its style to the seed, so Bold and Italic both gold seeds a
+            ' Bold Italic font.
             Dim font_style As Drawing.FontStyle
             If Button301.BackColor = Color.Gold Then
                 font_style = FontStyle.Bold
@@ -21,6 +20,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button300.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button299.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             ' A blank or whitespace-only name or size falls back to Arial 12 point Regular, and
             ' the gold buttons are then ignored for the seed.
@@ -101,6 +102,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button441.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button440.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             ' A blank name or size seeds Arial 12 point Regular and ignores the gold buttons.
             If Label150.Text.Trim = "" Or Label109.Text.Trim = "" Then
@@ -249,44 +252,44 @@ Partial Public Class Form30
 
     Private Sub Button606_Click(sender As Object, e As EventArgs) Handles Button606.Click
         If cli605 = 1 Then
-            cli605 = 1
-            Button605.BackColor = Color.Gold
-            Button606.BackColor = Color.Transparent
+            cli605 = 2
+            Button605.BackColor = Color.Transparent
+            Button606.BackColor = Color.Gold
             Button607.BackColor = Color.Transparent
         ElseIf cli605 = 2 Then
-            cli605 = 1
-            Button605.BackColor = Color.Gold
-            Button606.BackColor = Color.Transparent
+            cli605 = 2
+            Button605.BackColor = Color.Transparent
+            Button606.BackColor = Color.Gold
             Button607.BackColor = Color.Transparent
         ElseIf cli605 = 3 Then
-            cli605 = 1
-            Button605.BackColor = Color.Gold
-            Button606.BackColor = Color.Transparent
+            cli605 = 2
+            Button605.BackColor = Color.Transparent
+            Button606.BackColor = Color.Gold
             Button607.BackColor = Color.Transparent
         End If
     End Sub
 
     Private Sub Button607_Click(sender As Object, e As EventArgs) Handles Button607.Click
         If cli605 = 1 Then
-            cli605 = 1
-            Button605.BackColor = Color.Gold
+            cli605 = 3
+            Button605.BackColor = Color.Transparent
             Button606.BackColor = Color.Transparent
-            Button607.BackColor = Color.Transparent
+            Button607.BackColor = Color.Gold
         ElseIf cli605 = 2 Then
-            cli605 = 1
-            Button605.BackColor = Color.Gold
+            cli605 = 3
+            Button605.BackColor = Color.Transparent
             Button606.BackColor = Color.Transparent
-            Button607.BackColor = Color.Transparent
+            Button607.BackColor = Color.Gold
         ElseIf cli605 = 3 Then
-            cli605 = 1
-            Button605.BackColor = Color.Gold
+            cli605 = 3
+            Button605.BackColor = Color.Transparent
             Button606.BackColor = Color.Transparent
-            Button607.BackColor = Color.Transparent
+            Button607.BackColor = Color.Gold
         End If
     End Sub
 
     ''' <summary>
-    ''' Stores 1 in cli619 and leaves Button619 gold with Button620 and Button624 transparent. It
+    ''' Stores 1 in cli619 and leaves Button619 gold with Button620 and Button621 transparent. It
     ''' acts only when cli619 already holds 1, 2 or 3.
     ''' </summary>
     Private Sub Button619_Click(sender As Object, e As EventArgs) Handles Button619.Click
@@ -294,55 +297,55 @@ Partial Public Class Form30
             cli619 = 1
             Button619.BackColor = Color.Gold
             Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            Button621.BackColor = Color.Transparent
         ElseIf cli619 = 2 Then
             cli619 = 1
             Button619.BackColor = Color.Gold
             Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            Button621.BackColor = Color.Transparent
         ElseIf cli619 = 3 Then
             cli619 = 1
             Button619.BackColor = Color.Gold
             Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            Button621.BackColor = Color.Transparent
         End If
     End Sub
 
     Private Sub Button620_Click(sender As Object, e As EventArgs) Handles Button620.Click
         If cli619 = 1 Then
-            cli619 = 1
-            Button619.BackColor = Color.Gold
-            Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            cli619 = 2
+            Button619.BackColor = Color.Transparent
+            Button620.BackColor = Color.Gold
+            Button621.BackColor = Color.Transparent
         ElseIf cli619 = 2 Then
-            cli619 = 1
-            Button619.BackColor = Color.Gold
-            Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            cli619 = 2
+            Button619.BackColor = Color.Transparent
+            Button620.BackColor = Color.Gold
+            Button621.BackColor = Color.Transparent
         ElseIf cli619 = 3 Then
-            cli619 = 1
-            Button619.BackColor = Color.Gold
-            Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            cli619 = 2
+            Button619.BackColor = Color.Transparent
+            Button620.BackColor = Color.Gold
+            Button621.BackColor = Color.Transparent
         End If
     End Sub
 
     Private Sub Button621_Click(sender As Object, e As EventArgs) Handles Button621.Click
         If cli619 = 1 Then
-            cli619 = 1
-            Button619.BackColor = Color.Gold
+            cli619 = 3
+            Button619.BackColor = Color.Transparent
             Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            Button621.BackColor = Color.Gold
         ElseIf cli619 = 2 Then
-            cli619 = 1
-            Button619.BackColor = Color.Gold
+            cli619 = 3
+            Button619.BackColor = Color.Transparent
             Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            Button621.BackColor = Color.Gold
         ElseIf cli619 = 3 Then
-            cli619 = 1
-            Button619.BackColor = Color.Gold
+            cli619 = 3
+            Button619.BackColor = Color.Transparent
             Button620.BackColor = Color.Transparent
-            Button624.BackColor = Color.Transparent
+            Button621.BackColor = Color.Gold
         End If
     End Sub
 
