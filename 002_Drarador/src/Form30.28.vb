@@ -9,8 +9,8 @@ Partial Public Class Form30
     Private Sub Button594_Click(sender As Object, e As EventArgs) Handles Button594.Click
         Try
             Dim xkkq As FontStyle
-            ' Only one style is passed into the dialog. The first gold button in the order 593,
-            ' 592, 591 wins, so a bold and italic setting opens the dialog as Bold alone.
+            ' Every gold button among 593, 592 and 591 adds its style, so a bold and italic
+            ' setting opens the dialog as Bold Italic.
             If Button593.BackColor = Color.Gold Then
                 xkkq = FontStyle.Bold
             ElseIf Button592.BackColor = Color.Gold Then
@@ -20,6 +20,8 @@ Partial Public Class Form30
             Else
                 xkkq = FontStyle.Regular
             End If
+            If Button592.BackColor = Color.Gold Then xkkq = xkkq Or FontStyle.Italic
+            If Button591.BackColor = Color.Gold Then xkkq = xkkq Or FontStyle.Underline
             ' If either label is blank, the dialog opens as Arial 12 regular and the toggles are
             ' ignored. Or evaluates both sides, so both labels are always read.
             If Label211.Text.Trim = "" Or Label210.Text.Trim = "" Then
@@ -87,6 +89,8 @@ Partial Public Class Form30
             Else
                 xkkq = FontStyle.Regular
             End If
+            If Button413.BackColor = Color.Gold Then xkkq = xkkq Or FontStyle.Italic
+            If Button412.BackColor = Color.Gold Then xkkq = xkkq Or FontStyle.Underline
             ' A blank name or size opens the dialog as Arial 12 regular. A size that is not a
             ' number throws into the Catch at 115.
             If Label141.Text.Trim = "" Or Label140.Text.Trim = "" Then
@@ -564,7 +568,7 @@ Partial Public Class Form30
         End If
     End Sub
 
-    Private Sub Button535_Click(sender As Object, e As EventArgs) Handles Button553.Click
+    Private Sub Button535_Click(sender As Object, e As EventArgs) Handles Button535.Click
         If cli535 = 0 Then
             cli535 = 1
             Button535.BackColor = Color.Gold
