@@ -25,17 +25,17 @@ Partial Public Class Form30
             cli554 = 1
             Button554.BackColor = Color.Gold
             Button555.BackColor = Color.Transparent
-            Button518.BackColor = Color.Transparent
+            Button553.BackColor = Color.Transparent
         ElseIf cli554 = 2 Then
             cli554 = 1
             Button554.BackColor = Color.Gold
             Button555.BackColor = Color.Transparent
-            Button518.BackColor = Color.Transparent
+            Button553.BackColor = Color.Transparent
         ElseIf cli554 = 3 Then
             cli554 = 1
             Button554.BackColor = Color.Gold
             Button555.BackColor = Color.Transparent
-            Button518.BackColor = Color.Transparent
+            Button553.BackColor = Color.Transparent
         End If
     End Sub
 
@@ -44,17 +44,17 @@ Partial Public Class Form30
             cli554 = 2
             Button554.BackColor = Color.Transparent
             Button555.BackColor = Color.Gold
-            Button518.BackColor = Color.Transparent
+            Button553.BackColor = Color.Transparent
         ElseIf cli554 = 2 Then
             cli554 = 2
             Button554.BackColor = Color.Transparent
             Button555.BackColor = Color.Gold
-            Button518.BackColor = Color.Transparent
+            Button553.BackColor = Color.Transparent
         ElseIf cli554 = 3 Then
             cli554 = 2
             Button554.BackColor = Color.Transparent
             Button555.BackColor = Color.Gold
-            Button518.BackColor = Color.Transparent
+            Button553.BackColor = Color.Transparent
         End If
     End Sub
 
@@ -85,8 +85,7 @@ Partial Public Class Form30
     Private Sub Button422_Click(sender As Object, e As EventArgs) Handles Button422.Click
         Try
             Dim Fontst_P As FontStyle
-            ' Only one style flag reaches the prefilled font. Bold is checked first, then italic,
-            ' then underline, so the first gold toggle in that order decides the style.
+            ' Every gold toggle adds its style flag to the prefilled font.
             If Button421.BackColor = Color.Gold Then
                 Fontst_P = FontStyle.Bold
             ElseIf Button420.BackColor = Color.Gold Then
@@ -96,6 +95,8 @@ Partial Public Class Form30
             Else
                 Fontst_P = FontStyle.Regular
             End If
+            If Button420.BackColor = Color.Gold Then Fontst_P = Fontst_P Or FontStyle.Italic
+            If Button419.BackColor = Color.Gold Then Fontst_P = Fontst_P Or FontStyle.Underline
             ' A blank name, a blank size or a size of "0" falls back to Arial 12. This keeps CSng
             ' and the Font constructor from being handed text they reject, because a Font needs a
             ' size above zero.
@@ -241,6 +242,8 @@ Partial Public Class Form30
             Else
                 Fontst_P = FontStyle.Regular
             End If
+            If Button448.BackColor = Color.Gold Then Fontst_P = Fontst_P Or FontStyle.Italic
+            If Button447.BackColor = Color.Gold Then Fontst_P = Fontst_P Or FontStyle.Underline
             ' A blank name or size falls back to Arial 12 before CSng is reached.
             If Label151.Text.Trim() = "" Or Label152.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -298,6 +301,8 @@ Partial Public Class Form30
             Else
                 Fontst_P = FontStyle.Regular
             End If
+            If Button427.BackColor = Color.Gold Then Fontst_P = Fontst_P Or FontStyle.Italic
+            If Button426.BackColor = Color.Gold Then Fontst_P = Fontst_P Or FontStyle.Underline
             ' A blank name or size falls back to Arial 12 before CSng is reached.
             If Label145.Text.Trim() = "" Or Label146.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
