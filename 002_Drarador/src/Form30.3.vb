@@ -26,8 +26,8 @@ Partial Public Class Form30
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         'Font Option
         Try
-            ' Only one style goes into the starting font, checked in the order bold, italic,
-            ' underline. If bold and italic are both gold, the dialog opens with bold alone.
+            ' Every gold style button adds its style to the starting font, so bold and italic
+            ' both gold open the dialog as bold italic.
             Dim fs As FontStyle
             If Me.Button4.BackColor = Color.Gold Then
                 fs = Drawing.FontStyle.Bold
@@ -38,6 +38,8 @@ Partial Public Class Form30
             Else
                 fs = Drawing.FontStyle.Regular
             End If
+            If Me.Button5.BackColor = Color.Gold Then fs = fs Or Drawing.FontStyle.Italic
+            If Me.Button6.BackColor = Color.Gold Then fs = fs Or Drawing.FontStyle.Underline
 
             ' If the name or the size label is blank, the dialog starts at Arial 12 point regular.
             ' Because Or evaluates both sides, both labels are always read.
