@@ -195,9 +195,8 @@ Partial Public Class Form30
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Try
             Dim sf As System.Drawing.FontStyle
-            ' Only one style is passed to the dialog, taken from the first gold button in the
-            ' order bold, italic, underline. For example, if both Button9 and Button8 are gold,
-            ' the dialog opens with Bold alone.
+            ' Every gold button adds its style to the one passed to the dialog. For example, if
+            ' both Button9 and Button8 are gold, the dialog opens with Bold and Italic.
             If Button9.BackColor = Color.Gold Then
                 sf = FontStyle.Bold
             ElseIf Button8.BackColor = Color.Gold Then
@@ -207,6 +206,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button8.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button7.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             ' If either the name or the size is blank, the dialog opens on Arial 12 regular and
             ' the style buttons are ignored. Or evaluates both sides, which is harmless here
             ' because both are plain text checks.
@@ -276,6 +277,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button12.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button11.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             If Label23.Text.Trim = "" Or Label22.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular)
             Else
@@ -329,6 +332,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button16.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button15.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             If Label25.Text.Trim = "" Or Label24.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular)
             Else
@@ -382,6 +387,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button20.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button19.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             If Label27.Text.Trim = "" Or Label26.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular)
             Else
@@ -435,6 +442,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button24.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button23.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             If Label29.Text.Trim = "" Or Label28.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular)
             Else
@@ -488,6 +497,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button28.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button27.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             If Label31.Text.Trim = "" Or Label30.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular)
             Else
@@ -542,6 +553,8 @@ Partial Public Class Form30
             Else
                 sf = FontStyle.Regular
             End If
+            If Button32.BackColor = Color.Gold Then sf = sf Or FontStyle.Italic
+            If Button31.BackColor = Color.Gold Then sf = sf Or FontStyle.Underline
             If Label33.Text.Trim = "" Or Label32.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular)
             Else
