@@ -900,8 +900,8 @@ Partial Public Class Form30
         Try
             Dim ffff1 As FontStyle
             ' The dialog is seeded from the button colours, not from the cli fields, so colour and
-            ' flag must stay in step. Only one style is seeded, in the order Bold, Italic,
-            ' Underline. If Bold and Italic are both gold, the dialog opens as Bold only.
+            ' flag must stay in step. Every gold style is seeded, so with Bold and Italic both
+            ' gold the dialog opens as Bold Italic.
             If Button315.BackColor = Color.Gold Then
                 ffff1 = FontStyle.Bold
             ElseIf Button314.BackColor = Color.Gold Then
@@ -911,6 +911,8 @@ Partial Public Class Form30
             Else
                 ffff1 = FontStyle.Regular
             End If
+            If Button314.BackColor = Color.Gold Then ffff1 = ffff1 Or FontStyle.Italic
+            If Button313.BackColor = Color.Gold Then ffff1 = ffff1 Or FontStyle.Underline
             ' If either the font name or the size is missing, the dialog opens at Arial 12, which
             ' lies inside the 8 to 18 limits set below.
             If Label111.Text.Trim = "" Or Label110.Text.Trim = "" Then
