@@ -38,9 +38,9 @@ Partial Public Class Form30
     Private Sub Button503_Click(sender As Object, e As EventArgs) Handles Button503.Click
         Try
 
-            ' Only one style seeds the dialog, checked in the order bold, italic, underline. For
-            ' example, with bold and italic both Gold, the dialog opens as plain bold. The button
-            ' colour is what is read here, not the cli value.
+            ' Every Gold style seeds the dialog. For example, with bold and italic both Gold, the
+            ' dialog opens as bold italic. The button colour is what is read here, not the cli
+            ' value.
             Dim FS As FontStyle
             If Button502.BackColor = Color.Gold Then
                 FS = FontStyle.Bold
@@ -51,6 +51,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button501.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button500.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             ' If either label is blank, the toggles are ignored and the dialog starts at Arial 12
             ' regular.
@@ -127,6 +129,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button494.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button493.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label182.Text.Trim = "" Or Label181.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -186,6 +190,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button487.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button486.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label180.Text.Trim = "" Or Label179.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -245,6 +251,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button543.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button542.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label197.Text.Trim = "" Or Label196.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -304,6 +312,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button536.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button535.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label195.Text.Trim = "" Or Label194.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -363,6 +373,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button529.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button528.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label193.Text.Trim = "" Or Label192.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -422,6 +434,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button522.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button521.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label191.Text.Trim = "" Or Label190.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -481,6 +495,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button515.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button514.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label189.Text.Trim = "" Or Label188.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -540,6 +556,8 @@ Partial Public Class Form30
             Else
                 FS = FontStyle.Regular
             End If
+            If Button550.BackColor = Color.Gold Then FS = FS Or FontStyle.Italic
+            If Button549.BackColor = Color.Gold Then FS = FS Or FontStyle.Underline
 
             If Label199.Text.Trim = "" Or Label198.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
