@@ -10,8 +10,8 @@ Partial Public Class Form30
         Try
             'Stiluri font
             Dim fs As FontStyle
-            ' Only one style is passed to the dialog: bold wins over italic, italic over
-            ' underline, so a section saved as bold and italic reopens showing bold only.
+            ' Every gold button adds its style, so a section saved as bold and italic reopens
+            ' showing bold italic.
             If Button37.BackColor = Color.Gold Then
                 fs = FontStyle.Bold
             ElseIf Button36.BackColor = Color.Gold Then
@@ -21,6 +21,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button36.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button35.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             'Setare font
             If Label35.Text.Trim() = "" Or Label34.Text.Trim() = "" Then
                 ' If either label is blank the dialog opens at Arial 12 regular and the gold
@@ -92,6 +94,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button40.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button39.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             'Setare font
             If Label37.Text.Trim() = "" Or Label36.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -153,6 +157,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button44.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button43.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             'Setare font
             If Label39.Text.Trim() = "" Or Label38.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -213,6 +219,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button48.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button47.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             'Setare font
             If Label41.Text.Trim() = "" Or Label40.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -273,6 +281,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button52.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button51.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             'Setare font
             If Label43.Text.Trim() = "" Or Label42.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -333,6 +343,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button56.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button55.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             'Setare font
             If Label45.Text.Trim() = "" Or Label44.Text.Trim() = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
