@@ -22,8 +22,7 @@ Partial Public Class Form30
             Dim FSfont As FontStyle
 
             ' The preset style comes from the toggle colours, not from the cli fields, so Gold is
-            ' the state that counts here. Only one style goes into the preset: bold wins over
-            ' italic, and italic wins over underline.
+            ' the state that counts here. Every gold toggle adds its style to the preset.
             If Button322.BackColor = Color.Gold Then
                 FSfont = FontStyle.Bold
             ElseIf Button321.BackColor = Color.Gold Then
@@ -33,6 +32,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button321.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button320.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
 
             ' If either label is blank, nothing has been chosen yet, so the dialog starts from
@@ -169,6 +170,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button335.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button334.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
 
             ' There is no inner Try here. A size CSng cannot convert jumps to the outer Catch and
@@ -238,6 +241,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button363.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button362.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
 
             ' A size of "0" also falls back to Arial 12, because the Font constructor rejects
@@ -309,6 +314,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button370.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button369.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
 
             If Label127.Text.Trim = "" Or Label126.Text.Trim = "" Or Label126.Text.Trim = "0" Then
@@ -376,6 +383,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button377.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button376.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
 
             If Label129.Text.Trim = "" Or Label128.Text.Trim = "" Or Label128.Text.Trim = "0" Then
@@ -443,6 +452,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button384.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button383.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
             If Label131.Text.Trim = "" Or Label130.Text.Trim = "" Or Label130.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -510,6 +521,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button391.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button390.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
             If Label133.Text.Trim = "" Or Label132.Text.Trim = "" Or Label132.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -576,6 +589,8 @@ Partial Public Class Form30
             Else
                 FSfont = FontStyle.Regular
             End If
+            If Button398.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Italic
+            If Button397.BackColor = Color.Gold Then FSfont = FSfont Or FontStyle.Underline
 
             If Label135.Text.Trim = "" Or Label134.Text.Trim = "" Or Label134.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
