@@ -349,8 +349,8 @@ Partial Public Class Form30
             Dim ud As FontStyle
 
             ' The starting style is read from the button colours, not from the cli flags, so the
-            ' two must be kept in step. Only one style is passed: Bold beats Italic and Italic
-            ' beats Underline. A bold italic element therefore reopens the dialog as bold only.
+            ' two must be kept in step. Every gold button adds its style, so a bold italic element
+            ' reopens the dialog as bold italic.
             If Button453.BackColor = Color.Gold = True Then
                 ud = FontStyle.Bold
             ElseIf Button452.BackColor = Color.Gold = True Then
@@ -360,6 +360,8 @@ Partial Public Class Form30
             Else
                 ud = FontStyle.Regular
             End If
+            If Button452.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Italic
+            If Button451.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Underline
 
             ' If either label is blank, the dialog opens on Arial 12 pt regular instead of
             ' building a font from empty text.
@@ -440,6 +442,8 @@ Partial Public Class Form30
             Else
                 ud = FontStyle.Regular
             End If
+            If Button459.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Italic
+            If Button458.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Underline
 
             If Label172.Text.Trim = "" Or Label171.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -504,6 +508,8 @@ Partial Public Class Form30
             Else
                 ud = FontStyle.Regular
             End If
+            If Button466.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Italic
+            If Button465.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Underline
 
             If Label174.Text.Trim = "" Or Label173.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -568,6 +574,8 @@ Partial Public Class Form30
             Else
                 ud = FontStyle.Regular
             End If
+            If Button473.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Italic
+            If Button472.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Underline
 
             If Label176.Text.Trim = "" Or Label175.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -632,6 +640,8 @@ Partial Public Class Form30
             Else
                 ud = FontStyle.Regular
             End If
+            If Button480.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Italic
+            If Button479.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Underline
 
             If Label178.Text.Trim = "" Or Label177.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -696,6 +706,8 @@ Partial Public Class Form30
             Else
                 ud = FontStyle.Regular
             End If
+            If Button508.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Italic
+            If Button507.BackColor = Color.Gold = True Then ud = ud Or FontStyle.Underline
 
             If Label186.Text.Trim = "" Or Label185.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
