@@ -9,8 +9,8 @@ Partial Public Class Form30
     Private Sub Button559_Click(sender As Object, e As EventArgs) Handles Button559.Click
         Try
             Dim FC As FontStyle
-            ' Only one style reaches the preset. Bold wins over italic and italic over underline,
-            ' so bold plus underline opens as plain bold.
+            ' Every gold button adds its style to the preset, so bold plus underline opens as
+            ' bold underline.
             If Button560.BackColor = Color.Gold Then
                 FC = FontStyle.Bold
             ElseIf Button561.BackColor = Color.Gold Then
@@ -20,6 +20,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button561.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button562.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             ' An empty name, an empty size or a size of "0" falls back to the default, because the
             ' Font constructor rejects a size of zero or less.
             If Label200.Text.Trim = "" Or Label201.Text.Trim = "" Or Label201.Text.Trim = "0" Then
@@ -90,6 +92,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button568.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button569.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             If Label202.Text.Trim = "" Or Label203.Text.Trim = "" Or Label203.Text.Trim = "0" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -143,6 +147,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button588.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button587.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             If Label209.Text.Trim = "" Or Label208.Text.Trim = "" Or Label208.Text.Trim = "0" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -196,6 +202,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button584.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button583.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             If Label207.Text.Trim = "" Or Label206.Text.Trim = "" Or Label206.Text.Trim = "0" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -249,6 +257,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button580.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button579.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             If Label205.Text.Trim = "" Or Label204.Text.Trim = "" Or Label204.Text.Trim = "0" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -302,6 +312,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button230.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button229.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             If Label86.Text.Trim = "" Or Label85.Text.Trim = "" Or Label85.Text.Trim = "0" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -355,6 +367,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button610.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button611.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             ' Unlike the first six pickers, a size of "0" is not caught here. It reaches the Font
             ' constructor, which throws, and the Catch shows the message instead of the dialog.
             If Label215.Text.Trim = "" Or Label216.Text.Trim = "" Then
@@ -410,6 +424,8 @@ Partial Public Class Form30
             Else
                 FC = FontStyle.Regular
             End If
+            If Button624.BackColor = Color.Gold Then FC = FC Or FontStyle.Italic
+            If Button625.BackColor = Color.Gold Then FC = FC Or FontStyle.Underline
             ' As in Button608_Click, a size of "0" passes this check, makes the Font constructor
             ' throw, and ends in the Catch.
             If Label219.Text.Trim = "" Or Label220.Text.Trim = "" Then
