@@ -12,12 +12,13 @@ Partial Public Class Form30
     ' orientation and taa744 to taa748 the QR code. Unused columns are stored empty.
 
     ''' <summary>
-    ''' Builds the next invoice template number, optionally resets the default flag of the previous
-    ''' template of this invoice type, then inserts the new template row.
+    ''' Builds the next invoice template number, inserts the new template row, then, once it is
+    ''' written, optionally resets the default flag of the previous template of this invoice type.
     ''' </summary>
     Public Sub saave1()
         Try
             Dim serial, serial_wldia As Integer
+            Dim reset_previous As Boolean = False
             Dim nnno As String
             Dim groupedby As String = "فاتورة"
             strSQL11 = "select * from drarador014 where " & "taa02= '" & groupedby & "' order by taa01 "
@@ -45,13 +46,13 @@ Partial Public Class Form30
                 If kk13 >= 0 Then
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     serial_wldia = Val(data_row13.Item("serial"))
-                    update_record1("drarador014", "0", serial_wldia)
+                    reset_previous = True
                 End If
             Else
                 chh16 = 0
             End If
 
-            insert_record800("drarador014", nnno, "فاتورة", ToolStripLabel4.Text, ComboBox1.Text.Trim, ComboBox2.Text.Trim,
+            Dim inserted As Boolean = insert_record800("drarador014", nnno, "فاتورة", ToolStripLabel4.Text, ComboBox1.Text.Trim, ComboBox2.Text.Trim,
                 chh17, TextBox3.Text.Trim, Val(TextBox4.Text.Trim), Val(TextBox5.Text.Trim), Val(TextBox2.Text.Trim), Val(TextBox1.Text.Trim), Label3.Text, Label2.Text, cli105, cli104, cli103, cli102,
                 chh18, Val(TextBox11.Text.Trim), Val(TextBox21.Text.Trim), Val(TextBox7.Text.Trim), Val(TextBox6.Text.Trim), Label52.Text, Label51.Text, cli112, cli111, cli110, cli109,
                 chh19, Val(TextBox31.Text.Trim), Val(TextBox36.Text.Trim), Val(TextBox26.Text.Trim), Val(TextBox8.Text.Trim), Label54.Text, Label53.Text, cli119, cli118, cli117, cli116,
@@ -125,6 +126,10 @@ Partial Public Class Form30
                 chh90, Val(TextBox319.Text.Trim), Val(TextBox320.Text.Trim), Val(TextBox318.Text.Trim), Val(TextBox317.Text.Trim),
                 "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
                 "", "", "", "", "", "", "", "", "", "", "", "")
+
+            If reset_previous AndAlso inserted Then
+                update_record1("drarador014", "0", serial_wldia)
+            End If
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2693")
