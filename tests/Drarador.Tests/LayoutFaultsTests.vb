@@ -88,4 +88,42 @@ Public Class LayoutFaultsTests
         Call New SqlClient.SqlDataAdapter(sql, CSUD).Fill(ds)
         Return CStr(ds.Tables(0).Rows(0)(0))
     End Function
+
+    ' Print templates (Form30, shown as ButtonItem1702 shows it; its menu is hidden), a new invoice template: the
+    ' second of a section's three choices (Button605, Button606, Button607) is saved with it (taa732 = 2).
+    <Fact>
+    Public Sub APrintTemplateKeepsItsSecondChoice()
+        Assert.Equal("2", SavedTemplate("C74 second", Sub(t) Click(t.Button606), "taa732"))
+    End Sub
+
+    ' Print templates (Form30): the underline button of a section (Button535) turns it on, and the
+    ' new template is saved underlined (taa599 = 1).
+    <Fact>
+    Public Sub APrintTemplateKeepsItsUnderline()
+        Assert.Equal("1", SavedTemplate("C74 underline", Sub(t) Click(t.Button535), "taa599"))
+    End Sub
+
+    Private Function SavedTemplate(name As String, choose As Action(Of Form30), column As String) As String
+        program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                Call New Form30().Show()
+                Dim t = Application.OpenForms.OfType(Of Form30)().Single()
+                t.ComboBox1.Text = name : t.ComboBox2.SelectedIndex = 0
+                choose(t)
+                t.ToolStripButton2.PerformClick()
+                Dim saved = "select " & column & " from drarador014 where taa02 = 'فاتورة' and taa04 = '" & name & "'"
+                Assert.True(Count(saved) = 1, String.Join(" | ", boxes.Texts))
+                Return Text(saved)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Function
+
+    ' A click on a button of a tab page not shown (PerformClick clicks only a button that can be selected).
+    Private Shared Sub Click(b As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b, {EventArgs.Empty})
+    End Sub
 End Class
