@@ -69,8 +69,8 @@ Partial Public Class Form263
                 ' cr12 is used as the last row index, inclusive, and is also shown in Label48.
                 For io2 = 0 To cr12
                     ' Variables declared with Dim inside the loop and no initializer keep their
-                    ' value from the previous row, so mjme444, col44Diff, vat2 and mamamam1 carry
-                    ' over unless a branch assigns them.
+                    ' value from the previous row, so mjme444, col44Diff and vat2 carry over
+                    ' unless a branch assigns them.
                     Dim mjme444 As Decimal
                     Dim mjme222 As Decimal
                     Dim mjme555 As Decimal
@@ -174,8 +174,8 @@ Partial Public Class Form263
                                 Pvat = CStr(Val(DataGridView1.Rows(io2).Cells("Column29").Value))
                                 If Pvat = "0" Then
                                     ' v1per1 is built as text from the whole-number rate: "5"
-                                    ' becomes 1.05 and "15" becomes 1.15. Any other length leaves
-                                    ' v1per1 as it was before.
+                                    ' becomes 1.05 and "15" becomes 1.15. Any other rate gives
+                                    ' v1per1 as 1 plus the rate divided by 100.
                                     v1per1 = 1
                                 ElseIf Pvat.Length = 1 Then
                                     v1per1 = "1.0" & Pvat
@@ -354,6 +354,7 @@ Partial Public Class Form263
                     If ToolStripComboBox3.Text <> "" Then
                         If DataGridView1.Rows(io2).Cells("Column1").Value <> "" Then
                             Dim mamamam As Decimal
+                            mamamam1 = 0
 
                             ' Column68 picks the commission basis. Value 1 takes per_amou percent
                             ' of Column9, or of Column9 minus Column66 when Column62 is 2. Value 2
