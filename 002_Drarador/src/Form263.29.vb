@@ -7,6 +7,9 @@ Imports CrystalDecisions.[Shared]
 Partial Public Class Form263
     Inherits System.Windows.Forms.Form
 
+    ' Unit from Column4 of the row last shown by Infooo.
+    Private lode_infoo_unit As String
+
     ''' <summary>
     ''' Refreshes the stock and price panels for the product in row t1 of DataGridView1. ListView4
     ''' gets the total quantity and the per-store quantities, ListView1 gets the price tiers for the
@@ -56,24 +59,25 @@ Partial Public Class Form263
             tyu1 = DataGridView1.Rows(t1).Cells("Column4").Value
 
 
-            ' Second guard, on the Column1 value. If it equals the last product shown, the method
-            ' exits with both lists untouched, even when the row's Column4 unit differs, because
-            ' the unit is not part of this check. lode_infoo2 is set before the query runs, so a
-            ' value that finds no product is also remembered. An empty Column1 stores "" here,
-            ' which makes the next pick always refresh.
+            ' Second guard, on the Column1 value and the Column4 unit. If both equal the last
+            ' product and unit shown, the method exits with both lists untouched. lode_infoo2 is
+            ' set before the query runs, so a value that finds no product is also remembered. An
+            ' empty Column1 stores "" here, which makes the next pick always refresh.
             If lode_infoo2 = "" Then
                 lode_infoo1 = tyu
                 lode_infoo2 = tyu
+                lode_infoo_unit = tyu1
 
             Else
 
                 lode_infoo1 = tyu
-                If lode_infoo1 = lode_infoo2 Then
+                If lode_infoo1 = lode_infoo2 AndAlso tyu1 = lode_infoo_unit Then
                     Exit Sub
 
                 End If
 
                 lode_infoo2 = tyu
+                lode_infoo_unit = tyu1
 
             End If
 
