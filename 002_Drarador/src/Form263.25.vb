@@ -61,7 +61,7 @@ Partial Public Class Form263
                     End If
                     If aml = "1" Then
                         ' When aml is "1", the tiers are divided by the TextBox1 value. Gprofit
-                        ' multiplies cost by the same value. An empty, non-numeric or zero entry
+                        ' divides cost by the same value. An empty, non-numeric or zero entry
                         ' throws, and the outer Catch reports it.
                         p1 = p1 / TextBox1.Text.Trim : p2 = p2 / TextBox1.Text.Trim : p3 = p3 / TextBox1.Text.Trim
                         p4 = p4 / TextBox1.Text.Trim : p5 = p5 / TextBox1.Text.Trim : p6 = p6 / TextBox1.Text.Trim
