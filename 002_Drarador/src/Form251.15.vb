@@ -677,6 +677,7 @@ table_name + " set " + t1 + " = '" + t2 + "'," + t3 + " = '" + t4 + "'," + t5 + 
                 data_adapter20.Fill(data_set20)
                 kk20 = data_set20.Tables(0).Rows.Count - 1
                 ComboBox19.Items.Clear()
+                ComboBox20.Items.Clear()
 
                 For i = "0" To kk20
                     data_row20 = data_set20.Tables(0).Rows(i)
