@@ -840,6 +840,12 @@ Partial Public Class Form251
                     ToolStripMenuItem13.Visible = False
                 End If
 
+            Else
+                ToolStripMenuItem8.Text = "سعر آخر بيع عام : "
+                ToolStripMenuItem9.Text = "سعر آخر بيع للزبون : "
+                ToolStripMenuItem11.Text = "سعر آخر شراء : "
+                ToolStripMenuItem10.Text = "السعر الوسطي : "
+                ToolStripMenuItem12.Text = "ربح المادة : "
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4402")
