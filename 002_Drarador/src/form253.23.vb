@@ -239,6 +239,11 @@ Partial Public Class form253
                     ToolStripMenuItem10.Visible = False
                     ToolStripMenuItem11.Visible = False
                 End If
+            Else
+                ToolStripMenuItem8.Text = "سعر آخر بيع عام : "
+                ToolStripMenuItem9.Text = "سعر آخر بيع للزبون : "
+                ToolStripMenuItem11.Text = "سعر آخر شراء : "
+                ToolStripMenuItem10.Text = "السعر الوسطي : "
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4402")
