@@ -423,6 +423,7 @@ Partial Public Class form253
 
                             Dim taghmel_tab As Decimal
                             Dim bmix As Decimal
+                            taghmel_tab = 0
                             ' When Column68 is "1", the charge is a percentage per_amou of the
                             ' net unit price. With Column62 "2", Column66 is first taken off
                             ' that price.
