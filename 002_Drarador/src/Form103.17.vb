@@ -298,6 +298,7 @@ Partial Public Class Form103
                     If ToolStripComboBox3.Text <> "" Then
                         If DataGridView1.Rows(v).Cells("Column1").Value <> "" Then
                             Dim kk As Decimal
+                            qq = 0
                             If Val(CDbl(DataGridView1.Rows(v).Cells("Column68").Value)) = "1" Then
                                 ' Mode 1 is a percentage per_amou, rounded to 3 decimals. Basis 1
                                 ' is the net price and basis 2 is the net price less Column66. For
