@@ -361,6 +361,7 @@ go_to:
                             ' percentage of either the net (Column62 = 1) or the net minus
                             ' Column66 (Column62 = 2). With 2, it is the fixed Column63. With 3,
                             ' it is Column69, which falls back to the percentage when it is zero.
+                            s1 = 0
                             If Val(CDbl(DataGridView1.Rows(k).Cells("Column68").Value)) = "1" Then
 
                                 If Val(CDbl(DataGridView1.Rows(k).Cells("Column62").Value)) = "1" Then
