@@ -349,6 +349,7 @@ Partial Public Class Form103
                 Label2.Text = Val(TextBox40.Text.Trim) + Val(TextBox6.Text.Trim)
                 doo_103 = 2
                 TextBox17.Text = Val(Label22.Text) - Val(TextBox40.Text.Trim) - Val(TextBox6.Text)
+                doo_103 = 1
             End If
             TextBox22_TextChanged(sender, e)
         Catch ex As Exception
