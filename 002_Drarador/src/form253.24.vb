@@ -340,6 +340,7 @@ Partial Public Class form253
                 Label2.Text = Val(TextBox40.Text) + Val(TextBox6.Text.Trim)
                 doo_103 = "2"
                 TextBox17.Text = Val(Label22.Text) - Val(TextBox40.Text) - Val(TextBox6.Text)
+                doo_103 = "1"
             End If
 
             TextBox22_TextChanged(sender, e)
