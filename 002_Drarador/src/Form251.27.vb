@@ -28,6 +28,9 @@ Imports JbsaPrintDataGridView
 Partial Public Class Form251
     Inherits System.Windows.Forms.Form
 
+    ' Unit from Column4 of the row last shown by Infooo.
+    Private lode_infoo_unit As String
+
     ''' <summary>
     ''' Fills the stock, price and photo panels for the item on grid row t1. A repeat call for the
     ''' same row, or for the same item code, returns without changing the display.
@@ -62,19 +65,19 @@ Partial Public Class Form251
             ' compared with unite1 to unite3.
             Dim xs1 As String = DataGridView1.Rows(t1).Cells("Column1").Value
             Dim xs12 As String = DataGridView1.Rows(t1).Cells("Column4").Value
-            ' This second guard is keyed on the item code alone. A row with the same code as the
-            ' last one shown exits before the lists are cleared, even if its unit in Column4
-            ' differs. The unit is not part of this key, so the price rows stay those of the
-            ' earlier row.
+            ' This second guard is keyed on the item code and the unit in Column4. A row with the
+            ' same code and unit as the last one shown exits before the lists are cleared.
             If lode_infoo2 = "" Then
                 lode_infoo1 = xs1
                 lode_infoo2 = xs1
+                lode_infoo_unit = xs12
             Else
                 lode_infoo1 = xs1
-                If lode_infoo1 = lode_infoo2 Then
+                If lode_infoo1 = lode_infoo2 AndAlso xs12 = lode_infoo_unit Then
                     Exit Sub
                 End If
                 lode_infoo2 = xs1
+                lode_infoo_unit = xs12
             End If
             ' Both lists are cleared only after the two guards, so an early exit leaves the
             ' previous item's data on screen.
