@@ -5,6 +5,9 @@ Imports System.IO.Ports
 Partial Public Class form253
     Inherits System.Windows.Forms.Form
 
+    ' Unit from Column4 of the row last shown by Infooo.
+    Private lode_infoo_unit As String
+
     ''' <summary>
     ''' Fills ListView4 with the total and per-store stock for grid row t1. Fills ListView1 with the
     ''' price tiers for the row's unit and shows the item's photo in PictureBox2. Returns early when
@@ -42,17 +45,18 @@ Partial Public Class form253
                 ' skipped.
                 lode_infoo1 = lode9
                 lode_infoo2 = lode9
+                lode_infoo_unit = lode2
             Else
                 lode_infoo1 = lode9
-                ' This second guard checks the item number. A different grid row that holds the
-                ' same item also exits here, even when its unit in Column4 differs, so the price
-                ' tiers stay those of the unit shown first.
-                If lode_infoo1 = lode_infoo2 Then
+                ' This second guard checks the item number and the unit in Column4. A different
+                ' grid row that holds the same item in the same unit exits here.
+                If lode_infoo1 = lode_infoo2 AndAlso lode2 = lode_infoo_unit Then
                     Exit Sub
                 Else
                     ' Both guard values are stored before any data is loaded. If a load then
                     ' fails, the Catch clears them again.
                     lode_infoo2 = lode9
+                    lode_infoo_unit = lode2
                 End If
             End If
             ' The lists are cleared only after both guards, so an early exit keeps the current
