@@ -645,4 +645,39 @@ Public Class SalesFaultsTests
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
         Application.DoEvents()
     End Sub
+
+    ' A sales invoice (Form263) with a salesman (ToolStripComboBox3): a line with a fixed commission of 5 (Column68 2,
+    ' Column63 5) and a line with no commission basis (Column68 0) after it. The commission total (Label69, saved with
+    ' the invoice) is the first line's 5; the second line took the first line's commission too.
+    <Fact>
+    Public Sub ALineWithoutCommissionAfterOneWithItAddsNoCommission()
+        Dim inv = CType(Invoice("0"), Form263)
+        Line(inv, "B34S", "1", 0)
+        Line(inv, "B34S", "1", 1)
+        Tool(inv, "ToolStripComboBox3").Text = "مندوب ب34"
+        Dim g = inv.DataGridView1
+        g.Rows(0).Cells("Column68").Value = "2" : g.Rows(0).Cells("Column63").Value = "5"
+        g.Rows(1).Cells("Column68").Value = "0"
+        g.CurrentCell = g.Rows(0).Cells("Column3")
+        inv.Refdata()
+        Application.DoEvents()
+        Assert.True(Val(g.Rows(1).Cells("Column64").Value) = 0, g.Rows(1).Cells("Column64").Value & ": " & String.Join(" // ", boxes.Texts))
+        Assert.Equal(5.0, Val(Ctl(Of Label)(inv, "Label69").Text))
+    End Sub
+
+    ' A sales invoice (Form263) whose cash discount box (TextBox6) is cleared, which leaves the amount due (TextBox17)
+    ' as it was, then the amount due typed lower: the cash discount takes the difference. The typed amount was ignored.
+    <Fact>
+    Public Sub TheAmountDueTypedAfterTheCashDiscountClearedSetsTheDiscount()
+        Dim inv = Invoice("0")
+        Line(inv, "B34S", "2")
+        Dim due = Ctl(Of TextBox)(inv, "TextBox17")
+        Dim total = Val(due.Text)
+        Assert.True(total > 5, due.Text & ": " & String.Join(" // ", boxes.Texts))
+        Ctl(Of TextBox)(inv, "TextBox6").Text = ""
+        Assert.Equal(total, Val(due.Text))
+        due.Text = CStr(total - 5)
+        Application.DoEvents()
+        Assert.Equal(5.0, Val(Ctl(Of TextBox)(inv, "TextBox6").Text))
+    End Sub
 End Class
