@@ -266,6 +266,8 @@ Partial Public Class Form3
 
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1712")
+                    ProgressBar1.Value = 0
+                    Exit Sub
                 End Try
 
 
