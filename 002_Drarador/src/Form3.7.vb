@@ -218,8 +218,8 @@ Partial Public Class Form3
                         Next j
                     Next i
                     ProgressBar1.Value = 50
-                    ' Budget check per line. It runs before the old lines are deleted, so bala
-                    ' still includes what this voucher posted before the edit.
+                    ' Budget check per line. It runs before the old lines are deleted, so the rows
+                    ' this voucher posted before the edit are left out of bala.
                     For i = 0 To lin
                         acont = Modify_table(DataGrid1(i, 2).ToString)
                         acont = Modify_table(acont)
@@ -238,10 +238,11 @@ Partial Public Class Form3
                             Dim debt_debit As Decimal = 0
                             For j = 0 To kk
                                 Dim row As DataRow = data_set.Tables("treetable").Rows(j)
+                                If row("bkind").ToString = "قيد" AndAlso Val(row("bnumber").ToString) = Val(old_number) Then Continue For
                                 debt_credit += row("credit")
                                 debt_debit += row("debt")
                             Next j
-                            ' bala is debit minus credit over every row of the account's table,
+                            ' bala is debit minus credit over the account's rows outside this voucher,
                             ' e.g. debt 1500 and credit 700 give 800.
                             bala = debt_debit - debt_credit
                             dec = ListBox7.Items(2 * i)
