@@ -27,6 +27,7 @@ Partial Public Class Form3
             c = ds.Tables(0).Rows.Count - 1
             ' Only exactly one matching row loads the stored photo; no match and several matches
             ' both fall back to wph.jpg under pp1.
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             If c = 0 Then
                 Dim imageData As [Byte]() = DirectCast(ds.Tables(0).Rows(c)("photo"), [Byte]())
                 ' The stream stays open because an Image made from a stream needs that stream for
@@ -36,6 +37,7 @@ Partial Public Class Form3
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
             Dim ms As New System.IO.MemoryStream
             ' Saving in RawFormat keeps the encoding the picture was read in, so a JPEG is stored
             ' as a JPEG.
@@ -47,9 +49,12 @@ Partial Public Class Form3
             Dim SqlString As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim insertCmd As New SqlCommand(SqlString, cn)
             insertCmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = img
-            cn.Open()
-            insertCmd.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cn.Open()
+                insertCmd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2743")
         End Try
