@@ -148,6 +148,7 @@ Partial Public Class Form35
                     ' The photo is used only when exactly one lib_ph row exists; otherwise wph.jpg
                     ' from pp1 is shown. GDI+ needs the stream kept open for the image's lifetime,
                     ' so ms is not disposed. Failures here leave the picture unchanged.
+                    Dim oldImage As Image = PictureBox2.Image
                     If kk35 = 0 Then
                         ' Bind the picture box to the byte array returned from the database
                         Dim data As Byte() = data_set35.Tables(0).Rows(kk35)("photo")
@@ -160,6 +161,7 @@ Partial Public Class Form35
                         path = pp1 & "wph.jpg"
                         PictureBox2.Image = Image.FromFile(path)
                     End If
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
                 Catch ex As Exception
 
                 End Try
