@@ -241,6 +241,7 @@ Partial Public Class Form35
             DT_Pic = New DataSet
             SqlDB_Adapt.Fill(DT_Pic)
             Dim kk11 As Integer = DT_Pic.Tables(0).Rows.Count() - 1
+            Dim oldImage As Image = PictureBox1.Image
             If kk11 = 0 Then
                 Dim Img() As Byte
                 Img = CType(DT_Pic.Tables(0).Rows(kk11).Item("photo"), Byte())
@@ -251,6 +252,7 @@ Partial Public Class Form35
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Dim stream As New MemoryStream()
             ' Saving in RawFormat keeps the image's own encoding, whether it came from the
             ' database or the file.
