@@ -302,7 +302,7 @@ Partial Public Class Form35
 
             '**********
             strSQL2 = "select * from treetable1 where mnumber = @rt1 AND mchek = 1 or mnumber = @rt1 AND mchek = 4" & _
-                      " or mnumber = @rt2 AND mchek = 5 or mnumber = @rt2 AND mchek = 6"
+                      " or mnumber = @rt1 AND mchek = 5 or mnumber = @rt1 AND mchek = 6"
 
             data_adapter2 = New SqlDataAdapter(strSQL2, CSUD)
             ' With no row selected rt1 and rt2 stay Nothing, so an empty string is sent instead.
