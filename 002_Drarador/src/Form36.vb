@@ -187,6 +187,7 @@ Public Class Form36
 
             ' kk4 = 0 means exactly one matching photo row. No match or duplicates fall back to
             ' the file.
+            Dim oldImage As Image = PictureBox1.Image
             If kk4 = 0 Then
                 Dim img As Byte() = DirectCast(data_set4.Tables(0).Rows(kk4)("photo"), Byte())
                 Dim ms As New IO.MemoryStream(img)
@@ -194,6 +195,7 @@ Public Class Form36
             Else
                 PictureBox1.Image = Image.FromFile(pp1 + "wph.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Dim str As New IO.MemoryStream()
             ' RawFormat keeps the image's original encoding.
             PictureBox1.Image.Save(str, PictureBox1.Image.RawFormat)
@@ -618,7 +620,7 @@ Public Class Form36
         End Try
     End Sub
     ''' <summary>
-    ''' Sets matex to 0 for an empty name and to 1 when a non-empty name matches no treetable1 row.
+    ''' Sets matex to 1 when a non-empty name matches no treetable1 row, and to 0 otherwise.
     ''' </summary>
     Private Sub material_exist(ByVal matname As String)
         Dim data_set_1 As New DataSet
@@ -635,6 +637,8 @@ Public Class Form36
         Dim kd As Integer = data_set_1.Tables(0).Rows.Count - 1
         If kd < 0 Then
             matex = 1
+        Else
+            matex = 0
         End If
     End Sub
     ''' <summary>
