@@ -53,6 +53,7 @@ Partial Public Class Form3
 
         Dim data_connection As New System.Data.SqlClient.SqlConnection(m_ConnectString)
         data_connection.Open()
+        data_connection.Close()
 
         data_adapter = New SqlClient.SqlDataAdapter(sql, m_ConnectString)
         data_set = New DataSet
@@ -87,7 +88,7 @@ Partial Public Class Form3
         ' A voucher ranked above the user's rank stops here, before its lines are shown. Val of an
         ' empty rank gives 0, which never blocks. The header bindings stay in place on this path.
         If urank < Val(DomainUpDown1.Text.Trim) Then
-            Cursor = Cursors.Default
+            clear_voucher()
             Exit Sub
         End If
         DisplayResults()
@@ -222,6 +223,7 @@ Partial Public Class Form3
 
         Dim data_connection As New System.Data.SqlClient.SqlConnection(m_ConnectString)
         data_connection.Open()
+        data_connection.Close()
 
 
         data_adapter = New SqlClient.SqlDataAdapter(sql, m_ConnectString)
@@ -344,6 +346,7 @@ Partial Public Class Form3
 
         Dim data_connection As New System.Data.SqlClient.SqlConnection(m_ConnectString)
         data_connection.Open()
+        data_connection.Close()
 
         ' These locals hide the data_adapter and data_set fields, so after a new voucher is
         ' started the fields still hold the previously loaded voucher.
