@@ -563,4 +563,21 @@ Public Class StockFaultsTests
             timer.Dispose()
         End Sub
     End Class
+
+    ' Stores > stagnant items (Form36): after a run for a name that matches no item, a run for an item's name goes on
+    ' and fills the grid (the unknown name's flag stayed set, and every later run stopped before the grid).
+    <Fact>
+    Public Sub TheStagnantItemsRunAgainAfterAnUnknownName()
+        Dim f = Company()
+        Dim made = Item(f, "I36S1", "مادة راكدة ب36", Account(f, "3611", "مواد راكدة ب36"))
+        WithScreens(Sub(boxes)
+                        Dim r = CType(Opened("Form36", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0604")), Form36)
+                        For Each name In {"لا يوجد ب36", made}
+                            r.TextBox1.Text = name
+                            r.ToolStripButton1.PerformClick()
+                            Application.DoEvents()
+                        Next
+                        Assert.True(r.DataGridView1.Rows.Count >= 50, r.DataGridView1.Rows.Count & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
 End Class
