@@ -297,9 +297,8 @@ Partial Public Class Form30
     Private Sub Button106_Click(sender As Object, e As EventArgs) Handles Button106.Click
         Try
             Dim style As System.Drawing.FontStyle
-            ' The ElseIf chain passes only one style to the dialog's starting font. Bold wins over
-            ' italic, and italic wins over underline. So a field showing both bold and italic
-            ' opens the dialog as bold only.
+            ' Every gold style button adds its style to the dialog's starting font, so a field
+            ' showing both bold and italic opens the dialog as bold italic.
             If Button105.BackColor = Color.Gold Then
                 style = FontStyle.Bold
             ElseIf Button104.BackColor = Color.Gold Then
@@ -309,6 +308,8 @@ Partial Public Class Form30
             Else
                 style = FontStyle.Regular
             End If
+            If Button104.BackColor = Color.Gold Then style = style Or FontStyle.Italic
+            If Button103.BackColor = Color.Gold Then style = style Or FontStyle.Underline
             ' An empty name or size falls back to Arial at 12 points, regular. A size that is not
             ' numeric makes CSng throw. The Catch below then reports it and the dialog is not
             ' shown.
@@ -377,6 +378,8 @@ Partial Public Class Form30
             Else
                 style = FontStyle.Regular
             End If
+            If Button111.BackColor = Color.Gold Then style = style Or FontStyle.Italic
+            If Button110.BackColor = Color.Gold Then style = style Or FontStyle.Underline
             If Label52.Text.Trim = "" Or Label51.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -430,6 +433,8 @@ Partial Public Class Form30
             Else
                 style = FontStyle.Regular
             End If
+            If Button118.BackColor = Color.Gold Then style = style Or FontStyle.Italic
+            If Button117.BackColor = Color.Gold Then style = style Or FontStyle.Underline
             If Label54.Text.Trim = "" Or Label53.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -483,6 +488,8 @@ Partial Public Class Form30
             Else
                 style = FontStyle.Regular
             End If
+            If Button125.BackColor = Color.Gold Then style = style Or FontStyle.Italic
+            If Button124.BackColor = Color.Gold Then style = style Or FontStyle.Underline
             If Label56.Text.Trim = "" Or Label55.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -536,6 +543,8 @@ Partial Public Class Form30
             Else
                 style = FontStyle.Regular
             End If
+            If Button307.BackColor = Color.Gold Then style = style Or FontStyle.Italic
+            If Button306.BackColor = Color.Gold Then style = style Or FontStyle.Underline
             ' A size of "0" also falls back to Arial 12. A Font cannot be built with a size of
             ' zero, so without this test that value would raise an error instead of opening the
             ' dialog. Only this handler and Button134_Click test for "0".
@@ -593,6 +602,8 @@ Partial Public Class Form30
             Else
                 style = FontStyle.Regular
             End If
+            If Button132.BackColor = Color.Gold Then style = style Or FontStyle.Italic
+            If Button131.BackColor = Color.Gold Then style = style Or FontStyle.Underline
             ' Here too, "0" is treated like an empty size, so the dialog opens at Arial 12 instead
             ' of failing on a zero-size font.
             If Label58.Text.Trim = "" Or Label57.Text.Trim = "" Or Label57.Text.Trim = "0" Then
