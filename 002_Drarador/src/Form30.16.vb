@@ -9,9 +9,8 @@ Partial Public Class Form30
     ''' </summary>
     Private Sub Button141_Click(sender As Object, e As System.EventArgs) Handles Button141.Click
         Try
-            ' Only one style is carried into the starting font. The first gold toggle in the order
-            ' bold, italic, underline wins, so with bold and italic both highlighted the picker
-            ' opens as bold only.
+            ' Every gold toggle adds its style to the starting font, so with bold and italic both
+            ' highlighted the picker opens as bold italic.
             Dim fs As System.Drawing.FontStyle
             If Button140.BackColor = Color.Gold Then
                 fs = FontStyle.Bold
@@ -22,6 +21,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button139.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button138.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             ' A blank name, a blank size or a size of "0" opens the picker at Arial 12 regular
             ' instead, because a zero size would make the Font constructor throw. Or does not
             ' short-circuit, so all three tests always run.
@@ -99,6 +100,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button146.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button145.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             ' Same fallback rule as the other sections with the size tests written first. The
             ' outcome does not depend on the order of the tests.
             If Label61.Text.Trim = "" Or Label61.Text.Trim = "0" Or Label62.Text.Trim = "" Then
@@ -159,6 +162,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button153.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button152.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             If Label64.Text.Trim = "" Or Label63.Text.Trim = "" Or Label63.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
@@ -217,6 +222,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button434.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button433.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             If Label149.Text.Trim = "" Or Label148.Text.Trim = "" Or Label148.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
@@ -275,6 +282,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button160.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button159.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             If Label66.Text.Trim = "" Or Label65.Text.Trim = "" Or Label65.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
@@ -333,6 +342,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button405.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button404.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             If Label137.Text.Trim = "" Or Label136.Text.Trim = "" Or Label136.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
@@ -391,6 +402,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button167.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button166.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             If Label68.Text.Trim = "" Or Label67.Text.Trim = "" Or Label67.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
@@ -449,6 +462,8 @@ Partial Public Class Form30
             Else
                 fs = FontStyle.Regular
             End If
+            If Button174.BackColor = Color.Gold Then fs = fs Or FontStyle.Italic
+            If Button173.BackColor = Color.Gold Then fs = fs Or FontStyle.Underline
             If Label70.Text.Trim = "" Or Label69.Text.Trim = "" Or Label69.Text.Trim = "0" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
