@@ -8,8 +8,8 @@ Partial Public Class Form30
     Private Sub Button183_Click(sender As Object, e As EventArgs) Handles Button183.Click
         Try
 
-            ' Only one style flag is carried into the dialog. Bold wins over Italic and Italic
-            ' wins over Underline, so a group shown as bold and italic opens as plain bold.
+            ' Every lit style toggle is carried into the dialog, so a group shown as bold and
+            ' italic opens as bold italic.
             Dim currentFontFontStyle As FontStyle
             ' Comparing against Color.Gold makes the highlight color part of the state. A toggle
             ' lit in any other color is read as off here.
@@ -22,6 +22,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button181.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button180.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             ' Or evaluates all three tests. An empty name, an empty size or a size of "0" opens
             ' the dialog on Arial 12 Regular instead, because a Font cannot be built with a zero
             ' size.
@@ -82,7 +84,7 @@ Partial Public Class Form30
     Private Sub Button190_Click(sender As Object, e As EventArgs) Handles Button190.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button189.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -93,6 +95,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button188.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button187.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             If Label74.Text.Trim = "" Or Label73.Text.Trim = "" Or Label73.Text.Trim = "0" Then
                 FontDialog1.Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -138,7 +142,7 @@ Partial Public Class Form30
     Private Sub Button197_Click(sender As Object, e As EventArgs) Handles Button197.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button196.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -149,6 +153,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button195.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button194.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             If Label76.Text.Trim = "" Or Label75.Text.Trim = "" Or Label75.Text.Trim = "0" Then
                 FontDialog1.Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -194,7 +200,7 @@ Partial Public Class Form30
     Private Sub Button204_Click(sender As Object, e As EventArgs) Handles Button204.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button203.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -205,6 +211,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button202.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button201.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             If Label78.Text.Trim = "" Or Label77.Text.Trim = "" Or Label77.Text.Trim = "0" Then
                 FontDialog1.Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -250,7 +258,7 @@ Partial Public Class Form30
     Private Sub Button211_Click(sender As Object, e As EventArgs) Handles Button211.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button210.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -261,6 +269,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button209.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button208.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             If Label80.Text.Trim = "" Or Label79.Text.Trim = "" Or Label79.Text.Trim = "0" Then
                 FontDialog1.Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -306,7 +316,7 @@ Partial Public Class Form30
     Private Sub Button218_Click(sender As Object, e As EventArgs) Handles Button218.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button217.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -317,6 +327,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button216.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button215.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             If Label82.Text.Trim = "" Or Label81.Text.Trim = "" Or Label81.Text.Trim = "0" Then
                 FontDialog1.Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -362,7 +374,7 @@ Partial Public Class Form30
     Private Sub Button225_Click(sender As Object, e As EventArgs) Handles Button225.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button224.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -373,6 +385,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button223.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button222.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             If Label84.Text.Trim = "" Or Label83.Text.Trim = "" Or Label83.Text.Trim = "0" Then
                 FontDialog1.Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -418,7 +432,7 @@ Partial Public Class Form30
     Private Sub Button601_Click(sender As Object, e As EventArgs) Handles Button601.Click
         Try
 
-            ' Bold wins over Italic, and Italic over Underline; only one flag reaches the dialog.
+            ' Every lit style toggle is carried into the dialog.
             Dim currentFontFontStyle As FontStyle
             If Button602.BackColor = Color.Gold Then
                 currentFontFontStyle = FontStyle.Bold
@@ -429,6 +443,8 @@ Partial Public Class Form30
             Else
                 currentFontFontStyle = FontStyle.Regular
             End If
+            If Button603.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Italic
+            If Button604.BackColor = Color.Gold Then currentFontFontStyle = currentFontFontStyle Or FontStyle.Underline
             ' The name is tested on Label212 and the size on Label213, the reverse of the label
             ' order in the other groups.
             If Label212.Text.Trim = "" Or Label213.Text.Trim = "" Or Label213.Text.Trim = "0" Then
