@@ -20,8 +20,8 @@ Partial Public Class Form30
     Private Sub Button239_Click(sender As Object, e As EventArgs) Handles Button239.Click
         Try
             Dim font_style As Drawing.FontStyle
-            ' Only one style is carried into the dialog. Bold wins over italic and italic over
-            ' underline, so a section with bold and italic highlighted opens as bold only.
+            ' Every gold toggle adds its style to the dialog's starting font, so a section with
+            ' bold and italic highlighted opens as bold italic.
             If Button238.BackColor = Color.Gold Then
                 font_style = FontStyle.Bold
             ElseIf Button237.BackColor = Color.Gold Then
@@ -31,6 +31,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button237.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button236.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             ' If either the stored name or the stored size is blank, the dialog starts at Arial 12
             ' regular and the style toggles are ignored.
@@ -111,6 +113,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button244.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button243.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label90.Text.Trim = "" Or Label89.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -170,6 +174,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button251.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button250.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label92.Text.Trim = "" Or Label91.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -229,6 +235,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button258.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button257.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label94.Text.Trim = "" Or Label93.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -288,6 +296,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button265.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button264.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label96.Text.Trim = "" Or Label95.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -347,6 +357,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button272.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button271.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label98.Text.Trim = "" Or Label97.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -406,6 +418,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button279.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button278.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label100.Text.Trim = "" Or Label99.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -465,6 +479,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button286.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button285.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label102.Text.Trim = "" Or Label101.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
@@ -524,6 +540,8 @@ Partial Public Class Form30
             Else
                 font_style = FontStyle.Regular
             End If
+            If Button293.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Italic
+            If Button292.BackColor = Color.Gold Then font_style = font_style Or FontStyle.Underline
 
             If Label104.Text.Trim = "" Or Label103.Text.Trim = "" Then
                 FontDialog1.Font = New Drawing.Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
