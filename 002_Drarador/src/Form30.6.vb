@@ -94,6 +94,9 @@ Partial Public Class Form30
             CheckBox13.Checked = False
             CheckBox14.Checked = False
             CheckBox15.Checked = False
+            CheckBox51.Checked = False
+            CheckBox52.Checked = False
+            CheckBox53.Checked = False
             TextBox66.Text = ""
             TextBox71.Text = ""
             TextBox76.Text = ""
