@@ -143,9 +143,8 @@ Partial Public Class Form184
     Private Sub Button106_Click(sender As System.Object, e As System.EventArgs) Handles Button106.Click
         Try
             Dim ms_style As System.Drawing.FontStyle
-            ' Only the first lit button, checked in the order bold, italic, underline, goes into
-            ' the starting font. For example, bold and italic both lit start the dialog as Bold
-            ' alone.
+            ' Every lit button adds its style to the starting font. For example, bold and italic
+            ' both lit start the dialog as Bold Italic.
             If Button105.BackColor = Color.Gold Then
                 ms_style = FontStyle.Bold
             ElseIf Button104.BackColor = Color.Gold Then
@@ -155,6 +154,8 @@ Partial Public Class Form184
             Else
                 ms_style = FontStyle.Regular
             End If
+            If Button104.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Italic
+            If Button103.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Underline
             ' If either the font name or the size label is blank, the dialog opens on Arial 12
             ' regular and the lit buttons are ignored.
             If Label5.Text.Trim = "" Or Label4.Text.Trim = "" Then
@@ -230,6 +231,8 @@ Partial Public Class Form184
             Else
                 ms_style = FontStyle.Regular
             End If
+            If Button6.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Italic
+            If Button5.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Underline
             If Label2.Text.Trim = "" Or Label1.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -286,6 +289,8 @@ Partial Public Class Form184
             Else
                 ms_style = FontStyle.Regular
             End If
+            If Button13.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Italic
+            If Button12.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Underline
             If Label11.Text.Trim = "" Or Label7.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -344,6 +349,8 @@ Partial Public Class Form184
             Else
                 ms_style = FontStyle.Regular
             End If
+            If Button20.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Italic
+            If Button19.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Underline
             If Label13.Text.Trim = "" Or Label12.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -402,6 +409,8 @@ Partial Public Class Form184
             Else
                 ms_style = FontStyle.Regular
             End If
+            If Button27.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Italic
+            If Button26.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Underline
             If Label15.Text.Trim = "" Or Label14.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -460,6 +469,8 @@ Partial Public Class Form184
             Else
                 ms_style = FontStyle.Regular
             End If
+            If Button34.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Italic
+            If Button33.BackColor = Color.Gold Then ms_style = ms_style Or FontStyle.Underline
             If Label17.Text.Trim = "" Or Label16.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
