@@ -13,9 +13,8 @@ Partial Public Class Form184
     ''' </summary>
     Private Sub Button64_Click(sender As Object, e As EventArgs) Handles Button64.Click
         Try
-            ' Because this is an ElseIf chain, only one style seeds the dialog, in the order bold,
-            ' italic, underline. If Button63 and Button62 are both gold, the dialog opens bold but
-            ' not italic.
+            ' Every gold button adds its style to the dialog's starting font. If Button63 and
+            ' Button62 are both gold, the dialog opens bold italic.
             Dim gd As FontStyle
             If Button63.BackColor = Color.Gold Then
                 gd = FontStyle.Bold
@@ -26,6 +25,8 @@ Partial Public Class Form184
             Else
                 gd = FontStyle.Regular
             End If
+            If Button62.BackColor = Color.Gold Then gd = gd Or FontStyle.Italic
+            If Button61.BackColor = Color.Gold Then gd = gd Or FontStyle.Underline
             ' If either label is blank, the dialog opens at Arial 12 regular and the gold buttons
             ' are ignored. Using Or means both sides are always evaluated, which is harmless here
             ' because both are plain Trim calls.
@@ -93,6 +94,8 @@ Partial Public Class Form184
             Else
                 gd = FontStyle.Regular
             End If
+            If Button41.BackColor = Color.Gold Then gd = gd Or FontStyle.Italic
+            If Button40.BackColor = Color.Gold Then gd = gd Or FontStyle.Underline
             If Label26.Text.Trim = "" Or Label25.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -148,6 +151,8 @@ Partial Public Class Form184
             Else
                 gd = FontStyle.Regular
             End If
+            If Button48.BackColor = Color.Gold Then gd = gd Or FontStyle.Italic
+            If Button47.BackColor = Color.Gold Then gd = gd Or FontStyle.Underline
             If Label29.Text.Trim = "" Or Label28.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
@@ -203,6 +208,8 @@ Partial Public Class Form184
             Else
                 gd = FontStyle.Regular
             End If
+            If Button55.BackColor = Color.Gold Then gd = gd Or FontStyle.Italic
+            If Button54.BackColor = Color.Gold Then gd = gd Or FontStyle.Underline
             If Label32.Text.Trim = "" Or Label31.Text.Trim = "" Then
                 FontDialog1.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
             Else
