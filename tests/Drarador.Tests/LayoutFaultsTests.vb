@@ -103,19 +103,85 @@ Public Class LayoutFaultsTests
         Assert.Equal("1", SavedTemplate("C74 underline", Sub(t) Click(t.Button535), "taa599"))
     End Sub
 
+    ' Settings > print templates (Form30), voucher templates: a template saved with the third later field shown
+    ' (CheckBox51) does not pass it on to the next new template (taa198 = 0).
+    <Fact>
+    Public Sub ANewVoucherTemplateStartsWithItsFieldsHidden()
+        Assert.Equal("0", InTemplates(Function(t)
+                                          t.ToolStripButton13.PerformClick()
+                                          t.ComboBox3.Text = "B74 shown" : t.ComboBox4.SelectedIndex = 0 : t.CheckBox51.Checked = True
+                                          t.ToolStripButton14.PerformClick()
+                                          t.ComboBox3.Text = "B74 next" : t.ComboBox4.SelectedIndex = 0
+                                          t.ToolStripButton14.PerformClick()
+                                          Return Text("select taa198 from drarador014 where taa02 = 'سند' and taa04 = 'B74 next'")
+                                      End Function))
+    End Sub
+
+    ' Settings > print templates (Form30): a voucher template number with no saved template shows the default
+    ' layout, not what the template shown before had (amount in words at 55, CheckBox51 on).
+    <Fact>
+    Public Sub AMissingVoucherTemplateShowsTheDefaults()
+        Assert.Equal("30 False", InTemplates(Function(t)
+                                                 t.ToolStripButton13.PerformClick()
+                                                 Dim n = CInt(t.ToolStripTextBox2.Text)
+                                                 t.ComboBox3.Text = "B74 loaded" : t.ComboBox4.SelectedIndex = 0
+                                                 t.TextBox123.Text = "55" : t.CheckBox51.Checked = True
+                                                 t.ToolStripButton14.PerformClick()
+                                                 t.lode_t(n)
+                                                 t.lode_t(n + 1000)
+                                                 Return t.TextBox123.Text & " " & t.CheckBox51.Checked
+                                             End Function))
+    End Sub
+
+    ' Settings > print templates (Form30), invoice templates: New clears a section's underline button (Button579)
+    ' as it clears its flag.
+    <Fact>
+    Public Sub ANewInvoiceTemplateClearsTheUnderline()
+        Assert.Equal(Drawing.Color.Transparent, InTemplates(Function(t)
+                                                                t.TabControl1.SelectedTab = t.TabItem5
+                                                                t.Button579.PerformClick()
+                                                                t.ToolStripButton1.PerformClick()
+                                                                Return t.Button579.BackColor
+                                                            End Function))
+    End Sub
+
+    ' Settings > print templates (Form30): a field set bold and italic (Button105, Button104) keeps both when its
+    ' font dialog (Button106) is accepted unchanged.
+    <Fact>
+    Public Sub AFontAcceptedUnchangedKeepsItsStyles()
+        Assert.Equal("Gold Gold", InTemplates(Function(t)
+                                                  t.Button105.PerformClick() : t.Button104.PerformClick()
+                                                  Using ok As New Timer With {.Interval = 50}
+                                                      AddHandler ok.Tick, Sub()
+                                                                              For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                                                                  d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                                              Next
+                                                                          End Sub
+                                                      ok.Start()
+                                                      t.Button106.PerformClick()
+                                                  End Using
+                                                  Return t.Button105.BackColor.Name & " " & t.Button104.BackColor.Name
+                                              End Function))
+    End Sub
+
     Private Function SavedTemplate(name As String, choose As Action(Of Form30), column As String) As String
+        Return InTemplates(Function(t)
+                               t.ComboBox1.Text = name : t.ComboBox2.SelectedIndex = 0
+                               choose(t)
+                               t.ToolStripButton2.PerformClick()
+                               Return Text("select " & column & " from drarador014 where taa02 = 'فاتورة' and taa04 = '" & name & "'")
+                           End Function)
+    End Function
+
+    Private Function InTemplates(Of R)(steps As Func(Of Form30, R)) As R
         program.MainForm()
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()
         Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
             Try
-                Call New Form30().Show()
-                Dim t = Application.OpenForms.OfType(Of Form30)().Single()
-                t.ComboBox1.Text = name : t.ComboBox2.SelectedIndex = 0
-                choose(t)
-                t.ToolStripButton2.PerformClick()
-                Dim saved = "select " & column & " from drarador014 where taa02 = 'فاتورة' and taa04 = '" & name & "'"
-                Assert.True(Count(saved) = 1, String.Join(" | ", boxes.Texts))
-                Return Text(saved)
+                Dim t As New Form30 ' as ButtonItem1702 opens it; its menu (ButtonItem17) is hidden
+                t.Show()
+                Application.DoEvents()
+                Return steps(t)
             Finally
                 ProgramFixture.CloseOpened(before)
             End Try
