@@ -459,9 +459,11 @@ Partial Public Class Form37
                 ' row of this invoice gets the invoice-level profit and its percent of Label13.
                 ' With dis1 40 and Label13 200 the percent is 20.00. A Label13 of zero or less
                 ' stores 0.
-                strSQL19 = "select * from bill2 where bnumber = @bnumber"
+                strSQL19 = "select * from bill2 where bnumber = @bnumber and bill40 = @bill40 and orderz = @orderz and bill31='2'"
                 data_adapter19 = New SqlDataAdapter(strSQL19, CSUD)
                 data_adapter19.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(new_number) & "")
+                data_adapter19.SelectCommand.Parameters.AddWithValue("@bill40", ToolStripComboBox1.Text)
+                data_adapter19.SelectCommand.Parameters.AddWithValue("@orderz", CStr(orderz))
                 data_set19 = New DataSet
                 data_adapter19.Fill(data_set19)
                 kk19 = data_set19.Tables(0).Rows.Count - 1
@@ -567,7 +569,6 @@ Partial Public Class Form37
                         Else
                             per_ss = "0"
                         End If
-                        per_ss = per_ss * Val(TextBox3.Text.Trim)
                         ' Commission is posted only when positive. The bank account is credited
                         ' and the commission account debited. The two daily lines mirror that:
                         ' debit per_acc1 and credit card_acc1.
@@ -605,7 +606,6 @@ Partial Public Class Form37
                         Else
                             per_ss = "0"
                         End If
-                        per_ss = per_ss * Val(TextBox3.Text.Trim)
                         If per_ss > 0 Then
                             Call insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card2, datese, new_number, KIND_A, "", 0, orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
                             Call insert_record1(bank2_Commission, per_ss, "0", cus_card2, cus_card1, datese, new_number, KIND_A, "", 0, orderz, 0, "", 0, "", per_ss, 0, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
@@ -643,7 +643,6 @@ Partial Public Class Form37
                         Else
                             per_ss = "0"
                         End If
-                        per_ss = per_ss * Val(TextBox3.Text.Trim)
                         If per_ss > 0 Then
                             Call insert_record1(bank3_acc, "0", per_ss, per_acc3, cus_card2, datese, new_number, KIND_A, "", 0, orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
                             Call insert_record1(bank3_Commission, per_ss, "0", cus_card2, cus_card1, datese, new_number, KIND_A, "", 0, orderz, 0, "", 0, "", per_ss, 0, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "3", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
