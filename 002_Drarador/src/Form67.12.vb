@@ -320,6 +320,9 @@ Partial Public Class Form67
                             DataGridView1.Rows(uu).Cells("Column9").Value = DataGridView1.Rows(uu).Cells("Column7").Value
                         End If
                     End If
+                    ' Column8 keeps the discount as an amount, so tut's Column7 - Column8 gives the
+                    ' same net price.
+                    DataGridView1.Rows(uu).Cells("Column8").Value = CDbl((Val(DataGridView1.Rows(uu).Cells("Column7").Value) - Val(DataGridView1.Rows(uu).Cells("Column9").Value)).ToString(countn))
 
 
                 End If
