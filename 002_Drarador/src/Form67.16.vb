@@ -442,9 +442,11 @@ BB3:
             ' Every bill2 row of this invoice gets the same invoice-level gross profit prof1 and
             ' its percentage of the Label13 total. For example, prof1 = 50 and total 400 give
             ' 12.5. A total of 0 or less gives 0.
-            strSQL19 = "select * from bill2 where bnumber = @bnumber"
+            strSQL19 = "select * from bill2 where bnumber = @bnumber and bill40 = @bill40 and orderz = @orderz and bill31='1'"
             data_adapter19 = New SqlClient.SqlDataAdapter(strSQL19, CSUD)
             data_adapter19.SelectCommand.Parameters.AddWithValue("@bnumber", If(Modify_num(new_number), ""))
+            data_adapter19.SelectCommand.Parameters.AddWithValue("@bill40", ToolStripComboBox1.Text)
+            data_adapter19.SelectCommand.Parameters.AddWithValue("@orderz", CStr(orderz))
             data_set19 = New DataSet
             data_adapter19.Fill(data_set19)
             kk19 = data_set19.Tables(0).Rows.Count - 1
@@ -554,9 +556,8 @@ BB3:
                         per_ss = "0"
                     End If
 
-                    ' The commission is then multiplied by the TextBox3 rate. A rate of 1 leaves
-                    ' it as is, and 3.75 turns 10 into 37.5.
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
+                    ' The commission is taken from the converted amount, so it is already in local
+                    ' currency.
 
 
                     ' A positive commission is booked on four rows: bank1_acc and bank1_Commission
@@ -597,7 +598,6 @@ BB3:
                     Else
                         per_ss = "0"
                     End If
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
 
                     If per_ss > 0 Then
 
@@ -634,7 +634,6 @@ BB3:
                     Else
                         per_ss = "0"
                     End If
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
 
                     If per_ss > 0 Then
 
