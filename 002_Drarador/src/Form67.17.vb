@@ -578,11 +578,13 @@ Partial Public Class Form67
                 ' during a long update. User input on the form is handled at this point as well.
                 System.Windows.Forms.Application.DoEvents()
             Next
-            ' Matches on bnumber alone, without the branch or orderz filter used at 64. Every
-            ' bill2 row with this number gets the new gprof and perprof.
-            strSQL19 = "select * from bill2 where bnumber = @bnumber "
+            ' Matches on bnumber, branch and orderz, as at 64. Every bill2 row of this invoice gets
+            ' the new gprof and perprof.
+            strSQL19 = "select * from bill2 where bnumber = @bnumber and bill40 = @bill40 and orderz = @orderz and bill31='1'"
             data_adapter19 = New SqlClient.SqlDataAdapter(strSQL19, CSUD)
             data_adapter19.SelectCommand.Parameters.AddWithValue("@bnumber", Modify_num(now_number_bill67))
+            data_adapter19.SelectCommand.Parameters.AddWithValue("@bill40", ToolStripComboBox1.Text)
+            data_adapter19.SelectCommand.Parameters.AddWithValue("@orderz", If(old_orderz, ""))
             data_set19 = New DataSet()
             data_adapter19.Fill(data_set19)
             kk19 = data_set19.Tables(0).Rows.Count - 1
@@ -692,8 +694,8 @@ Partial Public Class Form67
                         per_ss = "0"
                     End If
 
-                    ' The rounded commission is then multiplied by TextBox3.
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
+                    ' The commission is taken from the converted amount, so it is already in local
+                    ' currency.
 
                     ' Four entries are written for the commission. The bank account and the
                     ' commission account hold the amount in opposite argument positions, and so do
@@ -731,7 +733,6 @@ Partial Public Class Form67
                         per_ss = "0"
                     End If
 
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
 
                     If per_ss > 0 Then
                         Insert_record1(bank2_acc, "0", per_ss, per_acc2, cus_card2, datese, now_number_bill67, KIND_A, "", 0, orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "2", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
@@ -766,7 +767,6 @@ Partial Public Class Form67
                         per_ss = "0"
                     End If
 
-                    per_ss = per_ss * Val(TextBox3.Text.Trim)
 
                     If per_ss > 0 Then
                         Insert_record1(bank3_acc, "0", per_ss, per_acc3, cus_card2, datese, now_number_bill67, KIND_A, "", 0, orderz, 0, "", 0, "", 0, per_ss, ComboBox3.Text, TextBox3.Text.Trim, KIND_E, KIND_R, datese, "", "", ToolStripComboBox1.Text.Trim, "2", ToolStripComboBox2.Text.Trim, "", "1", ToolStripLabel3.Text, "", "", "", "")
