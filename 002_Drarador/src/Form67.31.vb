@@ -98,6 +98,8 @@ Partial Public Class Form67
                     Else
                         ' A component with no stock sets the result to 0.
                         taj = 0
+                        m22 = 0
+                        m35 = 2
                     End If
                 Next
             Else
@@ -154,77 +156,6 @@ Partial Public Class Form67
         ' own Try so that an absent or busy port is skipped without stopping the rest, and errors
         ' are ignored.
         My.Computer.Audio.Play(pp1 & "beep-08b.wav", AudioPlayMode.Background)
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            ' The displays get Label20 as it stands before TextBox5 is updated below.
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '===============================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '===============================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM7", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
-        Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM8", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
-            my_port.Open()
-            my_port.Write(Convert.ToString(Chr(12)))
-            my_port.WriteLine("Change : " & Label20.Text.Trim)
-            my_port.Dispose()
-            my_port.Close()
-        Catch ex As Exception
-        End Try
-        '========================================================================
         If Label25.Text.Trim <> "" Then
             ' Setting TextBox5.Text raises TextChanged, which runs tut(). The call below also runs
             ' it when nothing was keyed.
@@ -234,6 +165,84 @@ Partial Public Class Form67
         ' This turns on the underpayment warning in TextBox5_Leave.
         pross01 = 1
         tut()
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            ' The displays get Label20 as recalculated above.
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '===============================
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '===============================
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM7", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '========================================================================
+        Try
+            Using my_port As New System.IO.Ports.SerialPort("COM8", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            my_port.Open()
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
+        Catch ex As Exception
+        End Try
+        '========================================================================
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
@@ -262,7 +271,7 @@ Partial Public Class Form67
 
             ' Each port is opened in its own Try, so a missing or busy port is skipped silently
             ' and the remaining ports are still written to.
-            Dim serialPort As Object = New SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             ' Each display is sent control character &HC before the amount lines.
             serialPort.Write(Convert.ToString(Chr(&HC)))
@@ -271,11 +280,12 @@ Partial Public Class Form67
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -283,11 +293,12 @@ Partial Public Class Form67
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -295,11 +306,12 @@ Partial Public Class Form67
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -307,11 +319,12 @@ Partial Public Class Form67
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
 
-            Dim serialPort As Object = New SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
+            Using serialPort As New SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
             serialPort.Open()
             serialPort.Write(Convert.ToString(Chr(&HC)))
 
@@ -319,15 +332,16 @@ Partial Public Class Form67
             serialPort.WriteLine("Total : " + Label2.Text.Trim())
             serialPort.Dispose()
             serialPort.Close()
+            End Using
         Catch ex As Exception
         End Try
 
-        ' Needs a current row; this line is outside any Try, so an empty grid raises here.
-        Dim i As Integer = DataGridView1.CurrentRow.Index.ToString
+        ' Without a current row i is -1 and the pending note is not applied.
+        Dim i As Integer = If(DataGridView1.CurrentRow Is Nothing, -1, DataGridView1.CurrentRow.Index)
 
         ' The pending note is applied only when one exists, then cleared so it is not applied to a
         ' later row.
-        If Label25.Text.Trim <> "" Then
+        If Label25.Text.Trim <> "" AndAlso i >= 0 Then
             DataGridView1.Rows(i).Cells("Column3").Value = Label25.Text
             Label25.Text = ""
             TextBox1.Text = ""
