@@ -26,7 +26,7 @@ Partial Public Class Form67
             Try
                 ' Each COM port from COM2 to COM6 is tried in its own Try, so a port that is
                 ' absent or busy is skipped silently and the invoice still opens.
-                Dim SerialPort1 As Object = New System.IO.Ports.SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
+                Using SerialPort1 As New System.IO.Ports.SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
                 SerialPort1.Open()
 
                 ' Chr(12) is a form feed, sent first so the display is cleared before the greeting
@@ -35,6 +35,7 @@ Partial Public Class Form67
                 SerialPort1.WriteLine("Welocme Customer")
                 SerialPort1.Dispose()
                 SerialPort1.Close()
+                End Using
 
             Catch ex As Exception
             End Try
@@ -42,51 +43,55 @@ Partial Public Class Form67
 
 
             Try
-                Dim SerialPort1 As Object = New System.IO.Ports.SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
+                Using SerialPort1 As New System.IO.Ports.SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
                 SerialPort1.Open()
 
                 SerialPort1.Write(Convert.ToString(Chr(12)))
                 SerialPort1.WriteLine("Welocme Customer")
                 SerialPort1.Dispose()
                 SerialPort1.Close()
+                End Using
 
             Catch ex As Exception
             End Try
 
 
             Try
-                Dim SerialPort1 As Object = New System.IO.Ports.SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
+                Using SerialPort1 As New System.IO.Ports.SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
                 SerialPort1.Open()
 
                 SerialPort1.Write(Convert.ToString(Chr(12)))
                 SerialPort1.WriteLine("Welocme Customer")
                 SerialPort1.Dispose()
                 SerialPort1.Close()
+                End Using
 
             Catch ex As Exception
             End Try
 
 
             Try
-                Dim SerialPort1 As Object = New System.IO.Ports.SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
+                Using SerialPort1 As New System.IO.Ports.SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
                 SerialPort1.Open()
 
                 SerialPort1.Write(Convert.ToString(Chr(12)))
                 SerialPort1.WriteLine("Welocme Customer")
                 SerialPort1.Dispose()
                 SerialPort1.Close()
+                End Using
 
             Catch ex As Exception
             End Try
 
             Try
-                Dim SerialPort1 As Object = New System.IO.Ports.SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
+                Using SerialPort1 As New System.IO.Ports.SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
                 SerialPort1.Open()
 
                 SerialPort1.Write(Convert.ToString(Chr(12)))
                 SerialPort1.WriteLine("Welocme Customer")
                 SerialPort1.Dispose()
                 SerialPort1.Close()
+                End Using
 
             Catch ex As Exception
             End Try
