@@ -16,7 +16,7 @@ Partial Public Class Form67
         ' from receiving the change.
         Try
             ' All displays use 9600 baud, 8 data bits, no parity and one stop bit.
-            Dim sps As Object = New System.IO.Ports.SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
+            Using sps As New System.IO.Ports.SerialPort("COM2", 9600, Parity.None, 8, StopBits.One)
             sps.Open()
             ' A form-feed character (0x0C) is written before the change line.
             sps.Write(Convert.ToString(Chr(&HC)))
@@ -24,51 +24,56 @@ Partial Public Class Form67
             sps.WriteLine("Change : " & Label20.Text.Trim)
             sps.Dispose()
             sps.Close()
+            End Using
         Catch ex As Exception
 
         End Try
         Try
-            Dim sps As Object = New System.IO.Ports.SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
+            Using sps As New System.IO.Ports.SerialPort("COM3", 9600, Parity.None, 8, StopBits.One)
             sps.Open()
             sps.Write(Convert.ToString(Chr(&HC)))
 
             sps.WriteLine("Change : " & Label20.Text.Trim)
             sps.Dispose()
             sps.Close()
+            End Using
         Catch ex As Exception
 
         End Try
         Try
-            Dim sps As Object = New System.IO.Ports.SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
+            Using sps As New System.IO.Ports.SerialPort("COM4", 9600, Parity.None, 8, StopBits.One)
             sps.Open()
             sps.Write(Convert.ToString(Chr(&HC)))
 
             sps.WriteLine("Change : " & Label20.Text.Trim)
             sps.Dispose()
             sps.Close()
+            End Using
         Catch ex As Exception
 
         End Try
         Try
-            Dim sps As Object = New System.IO.Ports.SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
+            Using sps As New System.IO.Ports.SerialPort("COM5", 9600, Parity.None, 8, StopBits.One)
             sps.Open()
             sps.Write(Convert.ToString(Chr(&HC)))
 
             sps.WriteLine("Change : " & Label20.Text.Trim)
             sps.Dispose()
             sps.Close()
+            End Using
         Catch ex As Exception
 
         End Try
 
         Try
-            Dim sps As Object = New System.IO.Ports.SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
+            Using sps As New System.IO.Ports.SerialPort("COM6", 9600, Parity.None, 8, StopBits.One)
             sps.Open()
             sps.Write(Convert.ToString(Chr(&HC)))
 
             sps.WriteLine("Change : " & Label20.Text.Trim)
             sps.Dispose()
             sps.Close()
+            End Using
         Catch ex As Exception
 
         End Try
