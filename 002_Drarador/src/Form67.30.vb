@@ -277,7 +277,7 @@ Partial Public Class Form67
     Private Sub Label24_TextChanged(sender As Object, e As EventArgs) Handles Label24.TextChanged
         ''For Display2
         Try
-            Dim serialPort_o = New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using serialPort_o As New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             serialPort_o.Open()
 
             serialPort_o.Write(Convert.ToString(Chr(12)))  ''clear data on pole display
@@ -295,13 +295,14 @@ Partial Public Class Form67
 
             serialPort_o.Dispose()
             serialPort_o.Close()
+            End Using
 
         Catch ex_one As Exception
 
         End Try
 
         Try
-            Dim serialPort_o = New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using serialPort_o As New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             serialPort_o.Open()
 
             serialPort_o.Write(Convert.ToString(Chr(12)))  ''clear data on pole display
@@ -318,6 +319,7 @@ Partial Public Class Form67
 
             serialPort_o.Dispose()
             serialPort_o.Close()
+            End Using
 
         Catch ex_one As Exception
 
@@ -325,7 +327,7 @@ Partial Public Class Form67
 
 
         Try
-            Dim serialPort_o = New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using serialPort_o As New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             serialPort_o.Open()
 
             serialPort_o.Write(Convert.ToString(Chr(12)))  ''clear data on pole display
@@ -342,13 +344,14 @@ Partial Public Class Form67
 
             serialPort_o.Dispose()
             serialPort_o.Close()
+            End Using
 
         Catch ex_one As Exception
 
         End Try
 
         Try
-            Dim serialPort_o = New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using serialPort_o As New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             serialPort_o.Open()
 
             serialPort_o.Write(Convert.ToString(Chr(12)))  ''clear data on pole display
@@ -365,13 +368,14 @@ Partial Public Class Form67
 
             serialPort_o.Dispose()
             serialPort_o.Close()
+            End Using
 
         Catch ex_one As Exception
 
         End Try
 
         Try
-            Dim serialPort_o = New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using serialPort_o As New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             serialPort_o.Open()
 
             serialPort_o.Write(Convert.ToString(Chr(12)))  ''clear data on pole display
@@ -388,6 +392,7 @@ Partial Public Class Form67
 
             serialPort_o.Dispose()
             serialPort_o.Close()
+            End Using
 
         Catch ex_one As Exception
 
