@@ -351,4 +351,63 @@ Public Class SalesTests
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
         Application.DoEvents()
     End Sub
+
+    ' Point of sale (Form37), discounts as a percentage (bas161 "1"): 10 typed as a line's discount sells it at 90% of its
+    ' price (the totals set the net price back to the price less 10).
+    <Fact>
+    Public Sub APointOfSaleLineKeepsItsPercentDiscount()
+        Dim was = {bas161, reselbox, bas170, bas653}
+        bas161 = "1" : bas170 = "1" : bas653 = "0"
+        Try
+            Dim pos = PointOfSale()
+            Scan(pos, "B23S")
+            Dim g = pos.DataGridView1
+            Dim price = Val(g.Rows(0).Cells("Column7").Value)
+            Assert.True(price > 0, String.Join(" // ", boxes.Texts))
+            g.CurrentCell = g.Rows(0).Cells("Column8")
+            g.BeginEdit(True)
+            g.EditingControl.Text = "10"
+            g.EndEdit()
+            Application.DoEvents()
+            Assert.Equal(price * 0.9, Val(g.Rows(0).Cells("Column9").Value), 2)
+            Assert.Equal(price * 0.9, Val(g.Rows(0).Cells("Column10").Value), 2)
+        Finally
+            bas161 = was(0) : reselbox = was(1) : bas170 = was(2) : bas653 = was(3)
+        End Try
+    End Sub
+
+    ' Point of sale (Form37) paid by card (SwitchButton1): with the second card's amount cleared, the first card's amount
+    ' follows the amount due when another item is scanned (the empty box stopped it with a conversion message).
+    <Fact>
+    Public Sub APointOfSaleCardAmountFollowsTheDueWithASecondCardBoxCleared()
+        Dim was = {reselbox, bas653}
+        bas653 = "0"
+        Try
+            Dim pos = PointOfSale()
+            Scan(pos, "B23S")
+            pos.SwitchButton1.Value = True
+            pos.TextBox25.Text = ""
+            boxes.Texts.Clear()
+            Scan(pos, "B23S")
+            Assert.True(Val(pos.Label13.Text) > 0, String.Join(" // ", boxes.Texts))
+            Assert.Equal(Val(pos.Label13.Text), Val(pos.TextBox22.Text))
+        Finally
+            reselbox = was(0) : bas653 = was(1)
+        End Try
+    End Sub
+
+    ' The point of sale (Form37, bas652 "37") opened from its menu, the first branch its default (reselbox).
+    Private Function PointOfSale() As Form37
+        bas652 = "37" : reselbox = CStr(Rows("select * from drarador026").First()("taa01"))
+        Dim pos = CType(Open("Form37", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401")), Form37)
+        Assert.True(pos IsNot Nothing, String.Join(" // ", boxes.Texts))
+        Return pos
+    End Function
+
+    ' Scans an item's code into the point of sale (TextBox1, then its add).
+    Private Shared Sub Scan(pos As Form37, code As String)
+        pos.TextBox1.Text = code
+        pos.add_new_item()
+        Application.DoEvents()
+    End Sub
 End Class
