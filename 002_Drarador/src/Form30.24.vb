@@ -888,9 +888,11 @@ Partial Public Class Form30
             ' template number and the type "فاتورة".
             ll100 = bba1
             delet_record4("drarador014", "taa01", ll100, "taa02", nnnm100)
-            MsgBox("تم حذف القالب بنجاح", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
-            ' ToolStripButton5_Click runs only after delet_record4 returns without throwing.
-            ToolStripButton5_Click(sender, e)
+            If delet_record4_ok Then
+                MsgBox("تم حذف القالب بنجاح", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                ' ToolStripButton5_Click runs only after delet_record4 reports that the delete ran.
+                ToolStripButton5_Click(sender, e)
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2717")
         End Try
