@@ -343,9 +343,9 @@ Partial Public Class Form37
 
             intY = intY + 6
 
-            ' The table and section line appears only when the order type is exactly "محلي". It
-            ' adds a 2 mm gap after it.
-            If data_row21.Item("bill84") = "محلي" Then
+            ' The table and section line appears only for the dine-in order type, in Arabic or
+            ' English. It adds a 2 mm gap after it.
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
 
                 str = Val(data_row21.Item("bill94"))
 
@@ -611,9 +611,9 @@ Partial Public Class Form37
 
                 Dim count_text_price As Integer
 
-                ' Estimates the printed name width as 2 mm per character of ppu1. The estimate
-                ' uses ppu1 even when the English name bill12 is printed.
-                count_text_price = CStr(data_row21.Item("ppu1")).ToString.Length * 2
+                ' Estimates the printed name width as 2 mm per character of the name that is
+                ' printed: bill12 for close_lan "2", otherwise ppu1.
+                count_text_price = CStr(If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))).Length * 2
 
                 width = Val(bas206) + Val(bas215) + Val(bas214)
 
