@@ -474,8 +474,9 @@ Partial Public Class Form37
                 ' not from measured text. With bas233 = 9, a 30-character name gives ki = 39.
                 ' Against bas206 = 25 that is 1.56, which rounds up to 2 lines, so xxx_end = lap.
                 ' ki is an Integer, so each product is rounded. For bas233 of 12 or more, the raw
-                ' character count is used.
-                ki = CStr(data_row21.Item("ppu1")).ToString.Length
+                ' character count is used. The name measured is the one printed: bill12 for
+                ' close_lan "2", otherwise ppu1.
+                ki = CStr(If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))).Length
                 If bas233 <= 9 Then
                     ki = ki * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
