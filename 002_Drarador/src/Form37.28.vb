@@ -641,10 +641,10 @@ Partial Public Class Form37
                 textwidth = CStr(data_row21("ppu1")).ToString.Length
 
                 ' The estimated width of the item name is its character count times a factor
-                ' chosen by the table font size bas233. Up to 10 the factor is 1.3, above 10 and
-                ' below 12 it is 1.83, and at 12 or more the raw count is kept. Assigning back to
-                ' Integer rounds the product.
-                If bas233 <= 10 Then
+                ' chosen by the table font size bas233. Up to 9 the factor is 1.3, above 9 and
+                ' below 10 it is 1.6, from 10 to below 12 it is 1.83, and at 12 or more the raw
+                ' count is kept. Assigning back to Integer rounds the product.
+                If bas233 <= 9 Then
                     textwidth = textwidth * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     textwidth = textwidth * 1.6
