@@ -733,10 +733,10 @@ Partial Public Class Form37
                 Len1 = CStr(data_row21.Item("ppu1")).ToString.Length
 
                 ' The character count is scaled by a factor that depends on the table font size
-                ' bas233. A size of 10 or less uses 1.3 and sizes above 10 and below 12 use 1.83.
-                ' Size 12 or more keeps the raw count. Len1 is an Integer, so the product is
-                ' rounded: 20 characters at size 9 give 26.
-                If bas233 <= 10 Then
+                ' bas233. A size of 9 or less uses 1.3, above 9 and below 10 uses 1.6, and from 10
+                ' to below 12 uses 1.83. Size 12 or more keeps the raw count. Len1 is an Integer,
+                ' so the product is rounded: 20 characters at size 9 give 26.
+                If bas233 <= 9 Then
                     Len1 = Len1 * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     Len1 = Len1 * 1.6
