@@ -238,7 +238,8 @@ Partial Public Class Form37
             long1 = long1 + 6
 
             ' Open tables print the table number and section. Saved bills print seating only when
-            ' bill84 is exactly "محلي"; no other order type prints this row or advances long1.
+            ' bill84 is the dine-in value, in Arabic or English; no other order type prints this
+            ' row or advances long1.
             If opeen_table = "open" Then
                 Name_ = Val(data_row21.Item("taa24"))
                 Dim myfont_jka24A As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
@@ -280,7 +281,7 @@ Partial Public Class Form37
 
                 long1 = long1 + 6 + 2
 
-            ElseIf data_row21.Item("bill84") = "محلي" Then
+            ElseIf data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
                 Name_ = Val(data_row21.Item("bill94"))
                 Dim myfont_jka24B As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
                 Dim stringformat_jka24B As New StringFormat()
