@@ -424,7 +424,7 @@ Partial Public Class Form67
                 Dim count As Integer = String_printer.ToString.Length
                 Dim count_ As Integer = strHello.ToString.Length
 
-                If bas233 <= 10 Then
+                If bas233 <= 9 Then
                     count = count * 1.4
                     count_ = count_ * 2
 
