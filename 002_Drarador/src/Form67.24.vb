@@ -494,11 +494,12 @@ Partial Public Class Form67
                     x = mycolumn
                 End If
                 '---------------------------------------
-                Dim amal As Integer = CStr(data_row21.Item("ppu1")).ToString.Length
-                ' Factor by table font size bas233: up to 10 gives 1.3, above 10 and below 12
-                ' gives 1.83, and 12 or more keeps the raw count. Assigning to the Integer rounds
-                ' half to even, so 25 characters × 1.3 = 32.5 becomes 32.
-                If bas233 <= 10 Then
+                Dim amal As Integer = CStr(If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))).Length
+                ' Factor by table font size bas233: up to 9 gives 1.3, above 9 and below 10 gives
+                ' 1.6, from 10 to below 12 gives 1.83, and 12 or more keeps the raw count.
+                ' Assigning to the Integer rounds half to even, so 25 characters × 1.3 = 32.5
+                ' becomes 32.
+                If bas233 <= 9 Then
                     amal = amal * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     amal = amal * 1.6
