@@ -322,7 +322,7 @@ Partial Public Class Form67
 
             row1 = row1 + 6
 
-            If data_row21.Item("bill84") = "محلي" Then
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
 
                 text_bill = Val(data_row21.Item("bill94"))
 
@@ -730,13 +730,14 @@ Partial Public Class Form67
                 End If
 
 
-                ' The wrap estimate is a scaled character count of ppu1, rounded to a whole number
-                ' when stored in the Integer hg_x. Sizes up to 10 scale by 1.3, sizes above 10 and
-                ' below 12 scale by 1.83, and 12 or more use the raw length. Example: a
+                ' The wrap estimate is a scaled character count of the printed name (bill12 for
+                ' close_lan "2", otherwise ppu1), rounded to a whole number
+                ' when stored in the Integer hg_x. Sizes up to 9 scale by 1.3, above 9 and below 10
+                ' by 1.6, from 10 to below 12 by 1.83, and 12 or more use the raw length. Example: a
                 ' 20-character name at size 9 gives 26.
-                hg_x = CStr(data_row21.Item("ppu1")).ToString.Length
+                hg_x = CStr(If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))).Length
 
-                If bas233 <= 10 Then
+                If bas233 <= 9 Then
                     hg_x = hg_x * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     hg_x = hg_x * 1.6
