@@ -239,9 +239,9 @@ Partial Public Class Form67
             k += 6
 
             '==========================================================================================================================
-            If data_row21.Item("bill84") = "محلي" Then
-                ' This table and section line is printed only when the order type is exactly the
-                ' Arabic dine-in label. When it prints, k advances 8 mm instead of 6.
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
+                ' This table and section line is printed only when the order type is the dine-in
+                ' label, Arabic or English. When it prints, k advances 8 mm instead of 6.
                 d = Val(data_row21.Item("bill94"))
                 Dim font320b As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
                 Dim strformat320b As New StringFormat() With {.Alignment = StringAlignment.Center}
@@ -577,10 +577,11 @@ Partial Public Class Form67
 
                 ' Estimates the printed width of the item name from its character count. Because
                 ' stl is an Integer, each product is rounded on assignment. For font sizes up to
-                ' 10 the factor is 1.3, above 10 and below 12 it is 1.83, and at 12 or more the
-                ' raw count is used. For example, 20 characters at size 9 gives 26.
+                ' 9 the factor is 1.3, above 9 and below 10 it is 1.6, from 10 to below 12 it is
+                ' 1.83, and at 12 or more the raw count is used. For example, 20 characters at
+                ' size 9 gives 26.
                 stl = CStr(data_row21.Item("ppu1")).ToString.Length
-                If bas233 <= 10 Then
+                If bas233 <= 9 Then
                     stl = stl * 1.3
                 ElseIf bas233 > 9 And bas233 < 10 Then
                     stl = stl * 1.6
