@@ -193,9 +193,8 @@ Partial Public Class Form67
             G1R.DrawString(string_packing, fontHeader21business, Brushes.Black, New RectangleF(51, X_High, 20, 6), format21business)
             X_High = X_High + 6
 
-            ' Only the Arabic dine-in label is tested here. An order stored as "Dine in" gets the
-            ' icon above but skips the table and section line.
-            If data_row21("bill84") = "محلي" Then
+            ' The table and section line is printed for the dine-in label, Arabic or English.
+            If data_row21("bill84") = "محلي" Or data_row21("bill84") = "Dine in" Then
 
                 string_packing = Val(data_row21.Item("bill94")) 'table num
                 Dim fontHeaderb As New System.Drawing.Font("Arial", CSng(11), FontStyle.Bold, GraphicsUnit.Point)
