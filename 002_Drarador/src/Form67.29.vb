@@ -182,9 +182,8 @@ Partial Public Class Form67
             Y = Y + 6
 
 
-            ' Only the Arabic dine-in value matches here, so the table and section line is not
-            ' printed for "Dine in".
-            If data_row21.Item("bill84") = "محلي" Then
+            ' The table and section line is printed for the dine-in value, Arabic or English.
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
 
                 TX1 = Val(data_row21.Item("bill94"))
                 Dim Font25 As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point) 'Table num
