@@ -244,6 +244,32 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' Point of sale, the restaurant's (Form37): a bill whose receipt goes straight to a printer the system lacks (bas238
+    ' "1", bas575), so that the print fails once the bill is saved, is not saved a second time when the user saves again.
+    <Fact>
+    Public Sub APointOfSaleBillWhosePrintFailsIsNotSavedTwice()
+        Dim kept = {bas238, bas575, bas16, bas585, bas650, bas137, bas576, bas581, reselbox}
+        reselbox = CStr(Rows("select * from drarador026").First()("taa02"))
+        bas652 = "37" : bas238 = "1" : bas575 = "B23 no such printer" : bas16 = "0" : bas585 = "" : bas650 = "" : bas137 = ""
+        bas576 = "1" : bas581 = ""
+        Try
+            Dim pos = Open("Form37", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401"))
+            Assert.True(pos IsNot Nothing, "not opened: " & String.Join(" // ", boxes.Texts))
+            Dim lines = Rows("select * from bill2 where bill31 = '2'").Count
+            Dim code = Ctl(Of TextBox)(pos, "TextBox1")
+            code.Text = "B23S"
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(code, {New KeyPressEventArgs(ChrW(13))})
+            Ctl(Of TextBox)(pos, "TextBox5").Text = Ctl(Of Label)(pos, "Label13").Text
+            Raise(Ctl(Of Label)(pos, "Label34"), "OnClick")
+            Assert.True(Rows("select * from bill2 where bill31 = '2'").Count = lines + 1, "not saved: " & String.Join(" // ", boxes.Texts))
+            Raise(Ctl(Of Label)(pos, "Label34"), "OnClick")
+            Assert.True(Rows("select * from bill2 where bill31 = '2'").Count = lines + 1, String.Join(" // ", boxes.Texts))
+        Finally
+            bas238 = kept(0) : bas575 = kept(1) : bas16 = kept(2) : bas585 = kept(3) : bas650 = kept(4) : bas137 = kept(5)
+            bas576 = kept(6) : bas581 = kept(7) : reselbox = kept(8)
+        End Try
+    End Sub
+
     ' The sales invoice opened from its menu (the first store chosen), its messages of opening kept.
     Private Function Invoice() As Form
         Dim inv = Open("Form263", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
