@@ -532,7 +532,7 @@ Partial Public Class Form37
                 ' Integer rounds the result.
                 w = SummHour.ToString.Length
                 h = wa_num1.ToString.Length
-                If bas233 <= 10 Then
+                If bas233 <= 9 Then
 
 
                     w = w * 1.4
