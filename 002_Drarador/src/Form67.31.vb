@@ -644,6 +644,8 @@ Partial Public Class Form67
             ' Fixed upper bound for the item loop below.
             Dim LL As Integer = kk21
 
+            data_row21 = data_set21.Tables(0).Rows(0)
+
             intY = ii
 
             ' The shop title is printed only when bas218 is non-empty. bas228 = "1" chooses bold.
@@ -891,9 +893,9 @@ Partial Public Class Form67
 
             intY = intY + 6
 
-            ' The table and section line appears only when the order type is exactly "محلي". It
-            ' adds a 2 mm gap after it.
-            If data_row21.Item("bill84") = "محلي" Then
+            ' The table and section line appears only for the dine-in order type, in Arabic or
+            ' English. It adds a 2 mm gap after it.
+            If data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
 
                 str = Val(data_row21.Item("bill94"))
 
@@ -1157,9 +1159,9 @@ Partial Public Class Form67
 
                 Dim count_text_price As Integer
 
-                ' Estimates the printed name width as 2 mm per character of ppu1. The estimate
-                ' uses ppu1 even when the English name bill12 is printed.
-                count_text_price = CStr(data_row21.Item("ppu1")).ToString.Length * 2
+                ' Estimates the printed name width as 2 mm per character of the name that is
+                ' printed: bill12 for close_lan "2", otherwise ppu1.
+                count_text_price = CStr(If(close_lan = "2", data_row21.Item("bill12"), data_row21.Item("ppu1"))).Length * 2
 
                 width = Val(bas206) + Val(bas215) + Val(bas214)
 
@@ -1508,7 +1510,7 @@ Partial Public Class Form67
             long1 = long1 + 6
 
             ' Open tables print the table number and section. Saved bills print seating only when
-            ' bill84 is exactly "محلي"; no other order type prints this row or advances long1.
+            ' bill84 is the dine-in type, in Arabic or English; no other order type prints this row.
             If opeen_table = "open" Then
                 Name_ = Val(data_row21.Item("taa24"))
                 Dim myfont_jka24A As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
@@ -1550,7 +1552,7 @@ Partial Public Class Form67
 
                 long1 = long1 + 6 + 2
 
-            ElseIf data_row21.Item("bill84") = "محلي" Then
+            ElseIf data_row21.Item("bill84") = "محلي" Or data_row21.Item("bill84") = "Dine in" Then
                 Name_ = Val(data_row21.Item("bill94"))
                 Dim myfont_jka24B As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
                 Dim stringformat_jka24B As New StringFormat()
@@ -1906,14 +1908,12 @@ Partial Public Class Form67
                         ' tall, so a wrapped name can run into the note line.
                         graphic.DrawString(Name_, myfont_jka34D, Brushes.Black, New RectangleF(x1, long1 + 1 + range1, hait1, range1 + +sp), stringformat_jka35)
                     Else
-                        ' Unlike the bold path, this path reads ppu1 and bill12 in both modes, so
-                        ' open-table rows must also contain these columns.
-                        Name_ = data_row21.Item("ppu1")
+                        Name_ = If(opeen_table = "open", data_row21.Item("taa03"), data_row21.Item("ppu1"))
 
 
                         graphic.DrawString(Name_, myfont_jka34, Brushes.Black, New RectangleF(x1, long1 + 1, hait1, range1 + +sp), stringformat_jka35)
 
-                        Name_ = data_row21.Item("bill12")
+                        Name_ = If(opeen_table = "open", data_row21.Item("taa04"), data_row21.Item("bill12"))
 
 
                         graphic.DrawString(Name_, myfont_jka34, Brushes.Black, New RectangleF(x1, long1 + 1 + range1, hait1, range1 + +sp), stringformat_jka35)
