@@ -126,7 +126,7 @@ Partial Public Class Form37
             delet_record90("bill2", "bnumber", Modify_num(now_number_bill67), "bill16", "i1", "bill31", "2", "bill40", data_row89("bill40")) : delet_record90("bill2", "bnumber", Modify_num(now_number_bill67), "bill16", "i2", "bill31", "2", "bill40", data_row89("bill40"))
             delet_record90("bill2", "bnumber", Modify_num(now_number_bill67), "bill16", "i18", "bill31", "2", "bill40", data_row89("bill40"))
             lap_datagridveiw1()
-            m_count1 = Modify_table(Label40.Text) : m_count1 = Modify_table(m_count1) : m_count1 = Modify_table(m_count1) : m_count2 = Modify_table(bas183) : m_count2 = Modify_table(m_count2) : m_count2 = Modify_table(m_count2)
+            m_count1 = Modify_table(bas163) : m_count1 = Modify_table(m_count1) : m_count1 = Modify_table(m_count1) : m_count2 = Modify_table(bas183) : m_count2 = Modify_table(m_count2) : m_count2 = Modify_table(m_count2)
             dis = 0
             ' desc holds the header discount, taken as 0 when Label17 is empty.
             If Label17.Text = "" Then desc = 0 Else desc = Label17.Text

@@ -258,7 +258,7 @@ Partial Public Class Form67
 
             Lap_datagridveiw1()
 
-            m_count1 = Modify_table(Label40.Text)
+            m_count1 = Modify_table(bas163)
             m_count1 = Modify_table(m_count1)
             m_count1 = Modify_table(m_count1)
 
