@@ -123,8 +123,8 @@ Private Sub ToolStripMenuItem20_Click(ByVal sender As Object, ByVal e As EventAr
             ' Each branch writes TextBox6, which raises TextBox6_TextChanged and recomputes Label2
             ' and, outside the bas653 case, TextBox17.
             If bas738 = "2" Then
-                ' With TextBox17 = 50 and TextBox41 = 20, TextBox6 becomes 30.
-                Dim hend As Decimal = Val(TextBox17.Text) - Val(TextBox41.Text)
+                ' With TextBox41 = 50 and TextBox17 = 45, TextBox6 becomes 5.
+                Dim hend As Decimal = Val(TextBox41.Text) - Val(TextBox17.Text)
                 TextBox6.Text = CDbl(hend.ToString(countn))
             ElseIf bas653 = "1" Then
                 Dim hend As Decimal = Val(TextBox41.Text) - Val(TextBox17.Text)

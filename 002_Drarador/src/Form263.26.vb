@@ -302,7 +302,7 @@ Partial Public Class Form263
                 Exit Sub
             End If
             If bas738 = "2" Then
-                Dim decm0003 As Decimal = Val(TextBox17.Text) - Val(Label26.Text)
+                Dim decm0003 As Decimal = Val(Label26.Text) - Val(TextBox17.Text)
                 TextBox6.Text = CDbl(decm0003.ToString(countn))
             Else
                 Dim decm0003 As Decimal

@@ -362,7 +362,7 @@ Partial Public Class form253
             Dim d As Decimal
 
             If bas738 = "2" Then
-                d = Val(TextBox17.Text) - Val(TextBox41.Text)
+                d = Val(TextBox41.Text) - Val(TextBox17.Text)
                 TextBox6.Text = CDbl(d.ToString(countn))
             Else
 
