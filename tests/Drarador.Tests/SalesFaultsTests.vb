@@ -669,6 +669,23 @@ Public Class SalesFaultsTests
     ' as it was, then the amount due typed lower: the cash discount takes the difference. The typed amount was ignored.
     <Fact>
     Public Sub TheAmountDueTypedAfterTheCashDiscountClearedSetsTheDiscount()
+        AmountDueSetsTheDiscount()
+    End Sub
+
+    ' The same with the discount on the invoice's total (bas738 "2"): the amount due 5 below the net gives a discount
+    ' of 5, not -5.
+    <Fact>
+    Public Sub TheAmountDueTypedWithTheDiscountOnTheTotalSetsTheDiscount()
+        Dim was = bas738
+        bas738 = "2"
+        Try
+            AmountDueSetsTheDiscount()
+        Finally
+            bas738 = was
+        End Try
+    End Sub
+
+    Private Sub AmountDueSetsTheDiscount()
         Dim inv = Invoice("0")
         Line(inv, "B34S", "2")
         Dim due = Ctl(Of TextBox)(inv, "TextBox17")
