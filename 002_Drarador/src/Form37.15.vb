@@ -249,94 +249,80 @@ Partial Public Class Form37
         pross01 = 1
         tut()
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                ' The displays get Label20 as recalculated above.
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            ' The displays get Label20 as recalculated above.
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '===============================
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '===============================
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '========================================================================
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '========================================================================
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '========================================================================
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM7", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM7", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '========================================================================
         Try
-            Dim my_port As Object = New System.IO.Ports.SerialPort("COM8", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using my_port As New System.IO.Ports.SerialPort("COM8", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             my_port.Open()
-            Try
-                my_port.Write(Convert.ToString(Chr(12)))
-                my_port.WriteLine("Change : " & Label20.Text.Trim)
-            Finally
-                my_port.Dispose()
-                my_port.Close()
-            End Try
+            my_port.Write(Convert.ToString(Chr(12)))
+            my_port.WriteLine("Change : " & Label20.Text.Trim)
+            my_port.Dispose()
+            my_port.Close()
+            End Using
         Catch ex As Exception
         End Try
         '========================================================================

@@ -12,63 +12,53 @@ Partial Public Class Form37
         ' Each port has its own Try so a missing or busy display skips only that port. The form
         ' feed, Chr(12), is written before the change line.
         Try
-            Dim MyPort As Object = New IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using MyPort As New IO.Ports.SerialPort("COM2", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            Try
-                MyPort.Write(Convert.ToString(Chr(12)))
-                MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            Finally
-                MyPort.Dispose()
-                MyPort.Close()
-            End Try
+            MyPort.Write(Convert.ToString(Chr(12)))
+            MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            MyPort.Dispose()
+            MyPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
-            Dim MyPort As Object = New IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using MyPort As New IO.Ports.SerialPort("COM3", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            Try
-                MyPort.Write(Convert.ToString(Chr(12)))
-                MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            Finally
-                MyPort.Dispose()
-                MyPort.Close()
-            End Try
+            MyPort.Write(Convert.ToString(Chr(12)))
+            MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            MyPort.Dispose()
+            MyPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
-            Dim MyPort As Object = New IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using MyPort As New IO.Ports.SerialPort("COM4", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            Try
-                MyPort.Write(Convert.ToString(Chr(12)))
-                MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            Finally
-                MyPort.Dispose()
-                MyPort.Close()
-            End Try
+            MyPort.Write(Convert.ToString(Chr(12)))
+            MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            MyPort.Dispose()
+            MyPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
-            Dim MyPort As Object = New IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using MyPort As New IO.Ports.SerialPort("COM5", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            Try
-                MyPort.Write(Convert.ToString(Chr(12)))
-                MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            Finally
-                MyPort.Dispose()
-                MyPort.Close()
-            End Try
+            MyPort.Write(Convert.ToString(Chr(12)))
+            MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            MyPort.Dispose()
+            MyPort.Close()
+            End Using
         Catch ex As Exception
         End Try
         Try
-            Dim MyPort As Object = New IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
+            Using MyPort As New IO.Ports.SerialPort("COM6", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)
             MyPort.Open()
-            Try
-                MyPort.Write(Convert.ToString(Chr(12)))
-                MyPort.WriteLine("Change : " + Label20.Text.Trim)
-            Finally
-                MyPort.Dispose()
-                MyPort.Close()
-            End Try
+            MyPort.Write(Convert.ToString(Chr(12)))
+            MyPort.WriteLine("Change : " + Label20.Text.Trim)
+            MyPort.Dispose()
+            MyPort.Close()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
