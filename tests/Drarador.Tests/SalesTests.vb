@@ -249,17 +249,13 @@ Public Class SalesTests
     <Fact>
     Public Sub APointOfSaleBillWhosePrintFailsIsNotSavedTwice()
         Dim kept = {bas238, bas575, bas16, bas585, bas650, bas137, bas576, bas581, reselbox}
-        reselbox = CStr(Rows("select * from drarador026").First()("taa02"))
-        bas652 = "37" : bas238 = "1" : bas575 = "B23 no such printer" : bas16 = "0" : bas585 = "" : bas650 = "" : bas137 = ""
+        bas238 = "1" : bas575 = "B23 no such printer" : bas16 = "0" : bas585 = "" : bas650 = "" : bas137 = ""
         bas576 = "1" : bas581 = ""
         Try
-            Dim pos = Open("Form37", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401"))
-            Assert.True(pos IsNot Nothing, "not opened: " & String.Join(" // ", boxes.Texts))
+            Dim pos = PointOfSale()
             Dim lines = Rows("select * from bill2 where bill31 = '2'").Count
-            Dim code = Ctl(Of TextBox)(pos, "TextBox1")
-            code.Text = "B23S"
-            GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(code, {New KeyPressEventArgs(ChrW(13))})
-            Ctl(Of TextBox)(pos, "TextBox5").Text = Ctl(Of Label)(pos, "Label13").Text
+            Scan(pos, "B23S")
+            pos.TextBox5.Text = pos.Label13.Text
             Raise(Ctl(Of Label)(pos, "Label34"), "OnClick")
             Assert.True(Rows("select * from bill2 where bill31 = '2'").Count = lines + 1, "not saved: " & String.Join(" // ", boxes.Texts))
             Raise(Ctl(Of Label)(pos, "Label34"), "OnClick")
