@@ -47,10 +47,10 @@ Partial Public Class Form37
                 Dim rtag003 As String = ""
                 Dim s As String
                 Dim t As String
-                s = Format(DateTimePicker1.Value, "yyyy-MM-dd")
-                t = Format(DateTimePicker1.Value, "HH:mm:ss")
-                ' The picker's local value is written with a literal "Z" and a 24-hour clock, for
-                ' example "2024-01-05T14:30:00Z".
+                s = Format(DateTimePicker1.Value.ToUniversalTime(), "yyyy-MM-dd")
+                t = Format(DateTimePicker1.Value.ToUniversalTime(), "HH:mm:ss")
+                ' The picker's value is converted to UTC and written with a "Z" and a 24-hour
+                ' clock, for example "2024-01-05T14:30:00Z".
                 qr002 = s + "T" + t + "Z"
                 If qr002 <> "" Then
                     rtag003 = convertTohex("03", qr002)
@@ -95,12 +95,16 @@ Partial Public Class Form37
                     g.CompositingQuality = CompositingQuality.HighQuality
                     g.DrawImage(MyBitMap, 0, 0)
                 End Using
-                Dim graphic As Graphics = Graphics.FromImage(newImage)
-                ' The white fill goes down first so that transparent pixels in the logo show white
-                ' rather than the QR modules underneath.
-                graphic.FillRectangle(Brushes.White, overlayX, overlayY, overlayWidth, overlayHeight)
-                graphic.DrawImage(overlayImage, overlayX, overlayY, overlayWidth, overlayHeight)
+                Using graphic As Graphics = Graphics.FromImage(newImage)
+                    ' The white fill goes down first so that transparent pixels in the logo show white
+                    ' rather than the QR modules underneath.
+                    graphic.FillRectangle(Brushes.White, overlayX, overlayY, overlayWidth, overlayHeight)
+                    graphic.DrawImage(overlayImage, overlayX, overlayY, overlayWidth, overlayHeight)
+                End Using
+                overlayImage.Dispose()
+                Dim oldImage As Image = PictureBox1.Image
                 PictureBox1.Image = newImage
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             Else
                 Dim rtag001 As String = ""
                 If bas740 <> "" Then
@@ -111,9 +115,8 @@ Partial Public Class Form37
                     rtag002 = convertTohex("02", bas741)
                 End If
                 Dim rtag003 As String = ""
-                ' "hh" is the 12-hour clock and the format has no AM/PM marker, so 02:00 and 14:00
-                ' produce the same text.
-                qr002 = Format(DateTimePicker1.Value, "yyyy-MM-dd hh:mm:ss")
+                ' "HH" is the 24-hour clock, so 02:00 and 14:00 produce different text.
+                qr002 = Format(DateTimePicker1.Value, "yyyy-MM-dd HH:mm:ss")
                 If qr002 <> "" Then
                     rtag003 = convertTohex("03", qr002)
                 End If
@@ -221,6 +224,7 @@ Partial Public Class Form37
                 ' This only checks that PictureBox9 holds an image. If it does not, the method
                 ' returns with no message. The local variable hides the PictureBox1 field.
                 Dim PictureBox1 = New Bitmap(PictureBox9.Image)
+                PictureBox1.Dispose()
             Catch ex As Exception
                 Return
             End Try
@@ -253,9 +257,12 @@ Partial Public Class Form37
                 g.CompositingQuality = CompositingQuality.HighQuality
                 g.DrawImage(MyBitMap, 0, 0)
             End Using
-            Dim graphic As Graphics = Graphics.FromImage(newImage)
-            graphic.FillRectangle(Brushes.White, overlayX, overlayY, overlayWidth, overlayHeight)
-            graphic.DrawImage(overlayImage, overlayX, overlayY, overlayWidth, overlayHeight)
+            Using graphic As Graphics = Graphics.FromImage(newImage)
+                graphic.FillRectangle(Brushes.White, overlayX, overlayY, overlayWidth, overlayHeight)
+                graphic.DrawImage(overlayImage, overlayX, overlayY, overlayWidth, overlayHeight)
+            End Using
+            overlayImage.Dispose()
+            MyBitMap.Dispose()
             PictureBox1.Image = newImage
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5351")
