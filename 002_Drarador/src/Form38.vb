@@ -975,7 +975,7 @@ ByVal t4 As String, ByVal t5 As String, ByVal t6 As String,
                 For ki As Integer = 0 To j
                     data_row = data_set.Tables(0).Rows(ki)
                     If data_row("mchek") = 1 Then
-                        mdraw(ListBox7.Items(4 * i).ToString.Trim)
+                        mdraw(data_row("mcom").ToString.Trim)
                     End If
                 Next ki
             Next i
