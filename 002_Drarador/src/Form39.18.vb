@@ -56,8 +56,8 @@ Partial Public Class Form39
 
             ' This writes one row with nine columns, one store name per column in the order read
             ' above. io picks how many columns get names: io = 2 fills three and sends six empty
-            ' strings. Only io 0 to 8 has a branch, so with ten or more stores no row is written
-            ' after the delete.
+            ' strings. From io = 8 up, the first nine names fill every column and later names are
+            ' not stored.
             If io = 0 Then
                 insert_record1("tdebt", ListBox10.Items(0), "", "", "", "", "", "", "", "")
             ElseIf io = 1 Then
@@ -74,7 +74,7 @@ Partial Public Class Form39
                 insert_record1("tdebt", ListBox10.Items(0), ListBox10.Items(1), ListBox10.Items(2), ListBox10.Items(3), ListBox10.Items(4), ListBox10.Items(5), ListBox10.Items(6), "", "")
             ElseIf io = 7 Then
                 insert_record1("tdebt", ListBox10.Items(0), ListBox10.Items(1), ListBox10.Items(2), ListBox10.Items(3), ListBox10.Items(4), ListBox10.Items(5), ListBox10.Items(6), ListBox10.Items(7), "")
-            ElseIf io = 8 Then
+            ElseIf io >= 8 Then
                 insert_record1("tdebt", ListBox10.Items(0), ListBox10.Items(1), ListBox10.Items(2), ListBox10.Items(3), ListBox10.Items(4), ListBox10.Items(5), ListBox10.Items(6), ListBox10.Items(7), ListBox10.Items(8))
             End If
 
