@@ -491,18 +491,18 @@ Partial Public Class Form39
 
             ' The loop runs from 0 to cr_h inclusive, so DataGrid1 needs at least cr_h + 1 rows.
             For i = 0 To Module1.cr_h
+                If i = 0 Then
+                    form28.DataGridView1.Rows.Clear()
+
+                    ' Rows.Add(count) adds that many empty rows. Example: cr_h = 4 gives 14
+                    ' rows, enough for indexes 0 to 4.
+                    form28.DataGridView1.Rows.Add(Module1.cr_h + 10)
+                End If
+
                 ' The cell text is compared as a number, so only rows with a negative amount in
                 ' column 2 are copied. Text that is not a number throws and ends the loop through
                 ' the Catch, leaving the rows written so far.
                 If (DataGrid1.Item(i, 2).ToString < 0) Then
-                    If i = 0 Then
-                        form28.DataGridView1.Rows.Clear()
-
-                        ' Rows.Add(count) adds that many empty rows. Example: cr_h = 4 gives 14
-                        ' rows, enough for indexes 0 to 4.
-                        form28.DataGridView1.Rows.Add(Module1.cr_h + 10)
-                    End If
-
                     i1 = DataGrid1.Item(i, 0).ToString
                     i2 = DataGrid1.Item(i, 2).ToString
                     i3 = DataGrid1.Item(i, 4).ToString
