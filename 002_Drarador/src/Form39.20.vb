@@ -356,12 +356,12 @@ Partial Public Class Form39
                         If sto_ex = 2 Then
                             For X2 = 0 To ListBox10.Items.Count - 1
 
-                                mdraw(ListBox7.Items(4 * X1).ToString.Trim, ListBox10.Items(X2), X2)
+                                mdraw(drcom!mcom.ToString.Trim, ListBox10.Items(X2), X2)
 
                             Next
                         Else
 
-                            mdraw(ListBox7.Items(4 * X1).ToString.Trim, ComboBoxEx1.Text, 0)
+                            mdraw(drcom!mcom.ToString.Trim, ComboBoxEx1.Text, 0)
 
                         End If
                     End If
