@@ -45,6 +45,7 @@ Partial Public Class Form39
     Private Sub Label3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.Click
         Try
             rsh = 0
+            msto1 = 0
             Label3.Select()
             Label3.Focus()
             Me.Cursor = Cursors.WaitCursor
@@ -180,7 +181,7 @@ Partial Public Class Form39
 
             Dim s As String
             Dim num As Decimal
-            Dim v, Total As Integer
+            Dim v As Integer, Total As Decimal
             Total = 0
             ' The quantity total is built only when both check boxes are unchecked. Otherwise
             ' Label25 shows 0.
@@ -199,8 +200,7 @@ Partial Public Class Form39
                         Else
                             num = CDbl(s)
                         End If
-                        ' Total is an Integer, so every sum is rounded as it is stored, halves to
-                        ' even. For example, 0 + 2.5 stores 2, then 2 + 1.5 stores 4.
+                        ' Total is a Decimal, so fractional quantities are summed without rounding.
                         Total = Total + num
                     Next
                 End If
