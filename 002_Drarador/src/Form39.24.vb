@@ -230,6 +230,9 @@ Partial Public Class Form39
                         End If
                         ' place13–place19 are divided by sub1, not sub2. They are rounded whatever
                         ' their sign.
+                        If sub1 = 0 Then
+                            sub1 = 1
+                        End If
                         place13 = Val(data_row("place12"))
                         If place13 <> 0 Then
                             place13 = place13 / sub1
