@@ -41,13 +41,12 @@ Partial Public Class Form39
                         tf1 = tt
                         Exit For
 
-                    ElseIf ut3 = 0 And ut2 > 0 Then
+                    ElseIf ut3 = 0 Or ut2 = 0 Then
+                        tf1 = tt
+                    ElseIf tt < ut3 And tt >= ut2 Then
                         tf1 = tt - ut2
                         tf2 = tf2 + 1
-                    ElseIf tt < ut3 And tt > ut2 Then
-                        tf1 = tt - ut2
-                        tf2 = tf2 + 1
-                    ElseIf tt > ut3 Then
+                    ElseIf tt >= ut3 Then
                         tf1 = tt - ut3
                         tf3 = tf3 + 1
                     ElseIf tt < ut2 Then
@@ -70,15 +69,15 @@ Partial Public Class Form39
                             Exit For
                         End If
 
-                    ElseIf ut3 > 0 And ut2 > 0 Then
+                    ElseIf ut3 > 0 Then
 
                         If (tf1 >= ut3) Then
                             tf1 = tf1 - ut3
                             tf3 = tf3 + 1
-                        ElseIf (tf1 < ut3 And tf1 >= ut2) Then
+                        ElseIf (tf1 < ut3 And tf1 >= ut2 And ut2 > 0) Then
                             tf1 = tf1 - ut2
                             tf2 = tf2 + 1
-                        ElseIf (tf1 < ut2) Then
+                        Else
                             tf1 = tf1
                             Exit For
                         End If
