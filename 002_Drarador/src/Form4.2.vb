@@ -261,8 +261,8 @@ Partial Public Class Form4
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Escape hides the suggestions and clears the typed name.
         If e.KeyChar = ChrW(Keys.Escape) Then
-            ListBox11.Visible = False
             TextBox1.Text = ""
+            ListBox11.Visible = False
             TextBox1.Select()
             TextBox1.Focus()
             Exit Sub
