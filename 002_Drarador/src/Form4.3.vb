@@ -8,6 +8,8 @@ Imports System.Data.Sql
 Partial Public Class Form4
     Inherits System.Windows.Forms.Form
 
+    Private bnFailed As Boolean
+
     Sub saave()
         Try
             lap_datagridveiw1()
@@ -132,24 +134,26 @@ Partial Public Class Form4
                     Next
 
                     ' The incoming cost blends the posted amount with the prior average, weighted
-                    ' by the prior balance: with Label10 = 50, emar = 10 and anwar = 4 it gives 50
-                    ' + 40 / 5 = 58. A balance of exactly -1 makes the divisor zero, and the
+                    ' by the prior balance: with Label10 = 50, emar = 10 and anwar = 4 it gives (50
+                    ' + 40) / 5 = 18. A balance of exactly -1 makes the divisor zero, and the
                     ' Decimal division throws after the ledger entries are already written.
-                    ikbal = Val(Label10.Text) * 1 + ((emar * anwar) / (anwar + 1))
+                    ikbal = (CDec(Val(Label10.Text) * 1) + (emar * anwar)) / (anwar + 1)
+                    bnFailed = False
                     ikbal = CDbl(ikbal.ToString("n4"))
                     ' The outgoing row is costed at emar and the incoming row at ikbal. The 1,0
                     ' and 0,1 pair in the 23rd and 24th values marks the direction.
                     insert_record_bn(cuur3, nnb, ComboBox7.Text, TextBox1.Text.Trim, "", "", bas42, 1, "", "", "", 0, Label15.Text, "", "", "", "", "", "", 0, 0, "", "", 1, 0, Label15.Text, ComboBox1.Text, 0, 0, dtt1, "آجل", "تكليف إخراج", Label10.Text, emar, TextBox3.Text.Trim, TextBox8.Text.Trim, 0, 0, Label15.Text, 0, 0, ComboBox1.Text, 1, ComboBox5.Text, ToolStripLabel3.Text, DomainUpDown1.Text, 0, 0, Label15.Text, 0, 0, "", 0, 0, orderz, Label10.Text, "", 0, 0, 0, 0, ComboBox19.Text.Trim, "", 0, "Mandated", "i14", 0, 0, 0, 0, 0, 0, 0, bas245, 0)
                     insert_record_bn(cuur3, nnb, ComboBox3.Text, TextBox1.Text.Trim, "", "", bas42, 1, "", "", "", 0, Label10.Text, "", "", "", "", "", "", 0, 0, "", "", 0, 1, Label10.Text, ComboBox2.Text, 0, 0, dtt1, "آجل", "تكليف إدخال", Label10.Text, ikbal, TextBox3.Text.Trim, TextBox8.Text.Trim, 0, 0, Label10.Text, 0, 0, ComboBox2.Text, 1, ComboBox5.Text, ToolStripLabel3.Text, DomainUpDown1.Text, 0, 0, 0, Label10.Text, 0, "", 0, 0, orderz, Label10.Text, "", 0, 0, 0, 0, ComboBox19.Text.Trim, "", 0, "Mandated", "i14", 0, 0, 0, 0, 0, 0, 0, bas245, 0)
 
+                    If bnFailed Then Exit Sub
                     ' Stock figures are refreshed only after both movement rows exist.
                     update_mat(TextBox1.Text.Trim)
                     Up_date_mat(TextBox1.Text.Trim, 2)
                 End If
 
             Next
-            ' This message appears even if a stock insert failed, because insert_record_bn shows
-            ' and swallows its own errors.
+            ' This message appears only when both stock inserts succeeded; insert_record_bn shows
+            ' its own errors.
             MsgBox("لقد تم إضافة الفاتورة بنجاح ", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A2844")
@@ -174,6 +178,7 @@ Partial Public Class Form4
             oCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message(), MsgBoxStyle.Exclamation, "DorroRio - A2858")
+            bnFailed = True
         Finally
 
             oCmd.Connection.Close()
@@ -238,7 +243,7 @@ Partial Public Class Form4
                 If Val(DataGridView1.Item(3, kkcor).Value) < 1 Then
                     DataGridView1.Item(3, kkcor).Value = 1
                 Else
-                    DataGridView1.Item(2, kkcor).Value = Val(DataGridView1.Item(2, kkcor).Value)
+                    DataGridView1.Item(3, kkcor).Value = Val(DataGridView1.Item(3, kkcor).Value)
                 End If
                 ' The amount is column 2 times column 3, e.g. 2.5 × 4 = 10, rounded by the countn
                 ' format.
