@@ -252,6 +252,7 @@ Partial Public Class Form4
                 data_set2 = New DataSet
                 data_adapter2.Fill(data_set2)
                 kk2 = data_set2.Tables(0).Rows.Count - 1
+                ComboBox5.Items.Clear()
                 If kk2 >= 0 Then
                     data_row2 = data_set2.Tables(0).Rows(kk2)
                     ComboBox5.Items.Add(data_row2.Item("unite1"))
@@ -483,7 +484,11 @@ Partial Public Class Form4
                 ' The invoice rows are removed last, after every dependent entry, because their
                 ' fields name the tables to clear.
                 delet_record4("drarador018", "taa01", snnb)
-                MsgBox("تم حذف الفاتورة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
+                If data_set3.Tables(0).Rows.Count = 0 Then
+                    MsgBox("تم حذف الفاتورة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2867")
