@@ -186,7 +186,7 @@ Partial Public Class Form43
             '-----------------------------------------------------
             If TextBox1.Text.Trim = "" And TextBox3.Text.Trim = "" And Label10.Text = "" Then
                 ' The branch order sets the filter priority. A non-empty Label10 overrides both
-                ' text boxes, TextBox1 comes next, and this plain listing is used only when all
+                ' text boxes, the two boxes come next, and this plain listing is used only when all
                 ' three are empty. Label10 is compared without Trim, so even a single space in it
                 ' counts as a value. mchek is compared as text against '1', '4' and '5'.
                 strSQL3 = "select * from treetable1 where mchek = '1' OR mchek = '4' OR mchek = '5' order by mfraction asc"
@@ -880,7 +880,7 @@ Partial Public Class Form43
                 End If
 
 
-            ElseIf TextBox1.Text.Trim <> "" And Label10.Text = "" Then
+            ElseIf (TextBox1.Text.Trim <> "" Or TextBox3.Text.Trim <> "") And Label10.Text = "" Then
                 strSQL1 = "select * from treetable1 where mcom = @mcom "
                 data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
                 ' The text is trimmed before matching, so leading or trailing spaces in TextBox1
@@ -889,7 +889,7 @@ Partial Public Class Form43
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
                 kk1 = data_set1.Tables(0).Rows.Count - 1
-                If kk1 >= 0 Then
+                If kk1 >= 0 And TextBox1.Text.Trim <> "" Then
                     ' If several rows share the mcom value, the last one returned is used. The
                     ' query has no ORDER BY, so which row that is depends on the server. With no
                     ' match this pass adds nothing, but the TextBox3 pass below can still run.
@@ -1562,15 +1562,16 @@ Partial Public Class Form43
                     End If
                 End If
 
-                ' This block sits inside the branch taken when TextBox1 has text and Label10 is
-                ' empty. It runs only in that case, and always after the TextBox1 listing above.
-                ' When TextBox3 alone holds text, none of the three branches matches and the grid
-                ' stays empty after the Clear at the top.
+                ' This block sits inside the branch taken when TextBox1 or TextBox3 has text and
+                ' Label10 is empty. It always runs after the TextBox1 listing above, which adds
+                ' nothing when TextBox1 is empty.
                 If TextBox3.Text.Trim <> "" Then
-                    ' The TextBox3 text is not part of this query. It returns the same rows, in
-                    ' the same mfraction order, as the listing used when every filter is empty.
-                    strSQL3 = "select * from treetable1 where mchek = '1' OR mchek = '4' OR mchek = '5' order by mfraction asc"
+                    ' The TextBox3 text is matched against trem2, as the box's own list (ListView2)
+                    ' searches it, with the same mchek values and mfraction order as the listing used
+                    ' when every filter is empty.
+                    strSQL3 = "select * from treetable1 where trem2 like '%' + @name + '%' and (mchek = '1' OR mchek = '4' OR mchek = '5') order by mfraction asc"
                     data_adapter3 = New SqlClient.SqlDataAdapter(strSQL3, CSUD)
+                    data_adapter3.SelectCommand.Parameters.AddWithValue("@name", TextBox3.Text.Trim)
                     data_set3 = New DataSet
                     data_adapter3.Fill(data_set3)
                     kk3 = data_set3.Tables(0).Rows.Count - 1
@@ -1585,7 +1586,7 @@ Partial Public Class Form43
                             If ComboBox2.Text = "الوحدة الاولى" Or ComboBox2.Text = "كل الوحدات" Then
                                 unt_i = 1
                                 ' The first-unit row of this pass applies the percentage pricing,
-                                ' unlike the extra unit rows and the single-unit modes further
+                                ' as do the extra unit rows and the single-unit modes further
                                 ' down.
                                 get_qqq1(Val(data_row3.Item("trem34")), Val(data_row3.Item("trem41")), Val(data_row3.Item("trem42")), Val(data_row3.Item("trem43")), Val(data_row3.Item("trem44")), Val(data_row3.Item("trem45")), Val(data_row3.Item("trem46")), Val(data_row3.Item("trem47")), Val(data_row3.Item("trem48")), Val(data_row3.Item("trem49")), Val(data_row3.Item("trem50")), Val(data_row3.Item("trem51")), Val(data_row3.Item("trem52")), Val(data_row3.Item("trem53")), Val(Val(data_row3.Item("trem55"))), Val(data_row3.Item("trem55")), Val(Val(data_row3.Item("sub1"))), Val(Val(data_row3.Item("sub2"))), Val(Val(data_row3.Item("trem35"))))
                                 If RadioButton2.Checked = True Or (RadioButton1.Checked = True And qqq_i > 0) Then
@@ -1705,82 +1706,77 @@ Partial Public Class Form43
                                         End If
                                     End If
                                     ' In this branch units 2 and 3 each get a row whenever the
-                                    ' first-unit row was listed. Their own quantity is never
-                                    ' tested against RadioButton1, so an in-stock listing can
-                                    ' still show a zero or negative second or third unit.
+                                    ' first-unit row was listed and their own quantity passes
+                                    ' the same RadioButton1 stock test.
                                     If ComboBox2.Text = "كل الوحدات" Then
 
-                                        ' The row is added before get_qqq1 runs for unit 2. qqq_i
-                                        ' must be written only after that call; moving the Column1
-                                        ' line above it would show the first unit's quantity on
-                                        ' the second unit's row.
-                                        DataGridView1.Rows.Add()
-                                        row_r = row_r + 1
-                                        DataGridView1.Rows(row_r).Cells("Column53").Value = True
-                                        DataGridView1.Rows(row_r).Cells("Column54").Value = data_row3.Item("trem10")
-
-
-                                        'اسم الصنف
-                                        DataGridView1.Rows(row_r).Cells("Column30").Value = ""
                                         ' unt_i must change before the call below. The argument
                                         ' list is identical for all three units, so unt_i is the
                                         ' only thing this handler varies between them.
                                         unt_i = 2
                                         get_qqq1(Val(data_row3.Item("trem34")), Val(data_row3.Item("trem41")), Val(data_row3.Item("trem42")), Val(data_row3.Item("trem43")), Val(data_row3.Item("trem44")), Val(data_row3.Item("trem45")), Val(data_row3.Item("trem46")), Val(data_row3.Item("trem47")), Val(data_row3.Item("trem48")), Val(data_row3.Item("trem49")), Val(data_row3.Item("trem50")), Val(data_row3.Item("trem51")), Val(data_row3.Item("trem52")), Val(data_row3.Item("trem53")), Val(Val(data_row3.Item("trem55"))), Val(data_row3.Item("trem55")), Val(data_row3.Item("sub1")), Val(data_row3.Item("sub2")), Val(data_row3.Item("trem35")))
-                                        ' The prices below are copied from trem12 to trem17 as
-                                        ' stored, with no Val and no pricing check. A
-                                        ' percentage-priced item therefore shows raw stored
-                                        ' figures on this row, while its first-unit row above
-                                        ' shows computed prices. A DBNull in the table stays
-                                        ' DBNull in the cell.
-                                        DataGridView1.Rows(row_r).Cells("Column1").Value = qqq_i
-                                        'الوحدة
-                                        DataGridView1.Rows(row_r).Cells("Column2").Value = data_row3.Item("unite2")
+                                        ' The row is added only after get_qqq1 runs for unit 2, so
+                                        ' qqq_i holds the second unit's quantity.
+                                        If RadioButton2.Checked = True Or (RadioButton1.Checked = True And qqq_i > 0) Then
+                                            DataGridView1.Rows.Add()
+                                            row_r = row_r + 1
+                                            DataGridView1.Rows(row_r).Cells("Column53").Value = True
+                                            DataGridView1.Rows(row_r).Cells("Column54").Value = data_row3.Item("trem10")
 
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column4").Value = data_row3.Item("trem12")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column5").Value = data_row3.Item("trem13")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column6").Value = data_row3.Item("trem14")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column7").Value = data_row3.Item("trem15")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column8").Value = data_row3.Item("trem16")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column9").Value = data_row3.Item("trem17")
 
-                                        ' The unit 3 row follows the same pattern. It is added and
-                                        ' filled with no stock test once the first-unit row is
-                                        ' listed, and its prices are copied raw from trem18 to
-                                        ' trem23.
-                                        DataGridView1.Rows.Add()
-                                        row_r = row_r + 1
-                                        DataGridView1.Rows(row_r).Cells("Column53").Value = True
-                                        DataGridView1.Rows(row_r).Cells("Column54").Value = data_row3.Item("trem11")
+                                            'اسم الصنف
+                                            DataGridView1.Rows(row_r).Cells("Column30").Value = ""
+                                            ' The prices below use trem12 to trem17 with the same
+                                            ' pricing rule as the first-unit row above.
+                                            DataGridView1.Rows(row_r).Cells("Column1").Value = qqq_i
+                                            'الوحدة
+                                            DataGridView1.Rows(row_r).Cells("Column2").Value = data_row3.Item("unite2")
 
-                                        'اسم الصنف
-                                        DataGridView1.Rows(row_r).Cells("Column30").Value = ""
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column4").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem12"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column5").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem13"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column6").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem14"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column7").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem15"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column8").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem16"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column9").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem17"))
+                                        End If
+
+                                        ' The unit 3 row follows the same pattern, with its own
+                                        ' stock test and prices from trem18 to trem23.
                                         unt_i = 3
                                         get_qqq1(Val(data_row3.Item("trem34")), Val(data_row3.Item("trem41")), Val(data_row3.Item("trem42")), Val(data_row3.Item("trem43")), Val(data_row3.Item("trem44")), Val(data_row3.Item("trem45")), Val(data_row3.Item("trem46")), Val(data_row3.Item("trem47")), Val(data_row3.Item("trem48")), Val(data_row3.Item("trem49")), Val(data_row3.Item("trem50")), Val(data_row3.Item("trem51")), Val(data_row3.Item("trem52")), Val(data_row3.Item("trem53")), Val(Val(data_row3.Item("trem55"))), Val(data_row3.Item("trem55")), Val(data_row3.Item("sub1")), Val(data_row3.Item("sub2")), Val(data_row3.Item("trem35")))
-                                        ' qqq_i is read only after the unit 3 call, so it reflects
-                                        ' unt_i = 3 and not the unit 2 value written two rows up.
-                                        DataGridView1.Rows(row_r).Cells("Column1").Value = qqq_i
-                                        'الوحدة
-                                        DataGridView1.Rows(row_r).Cells("Column2").Value = data_row3.Item("unite3")
+                                        If RadioButton2.Checked = True Or (RadioButton1.Checked = True And qqq_i > 0) Then
+                                            DataGridView1.Rows.Add()
+                                            row_r = row_r + 1
+                                            DataGridView1.Rows(row_r).Cells("Column53").Value = True
+                                            DataGridView1.Rows(row_r).Cells("Column54").Value = data_row3.Item("trem11")
 
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column4").Value = data_row3.Item("trem18")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column5").Value = data_row3.Item("trem19")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column6").Value = data_row3.Item("trem20")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column7").Value = data_row3.Item("trem21")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column8").Value = data_row3.Item("trem22")
-                                        '-----------------------------------------------------------
-                                        DataGridView1.Rows(row_r).Cells("Column9").Value = data_row3.Item("trem23")
+                                            'اسم الصنف
+                                            DataGridView1.Rows(row_r).Cells("Column30").Value = ""
+                                            ' qqq_i is read only after the unit 3 call, so it reflects
+                                            ' unt_i = 3 and not the unit 2 value written two rows up.
+                                            DataGridView1.Rows(row_r).Cells("Column1").Value = qqq_i
+                                            'الوحدة
+                                            DataGridView1.Rows(row_r).Cells("Column2").Value = data_row3.Item("unite3")
+
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column4").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem18"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column5").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem19"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column6").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem20"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column7").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem21"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column8").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem22"))
+                                            '-----------------------------------------------------------
+                                            DataGridView1.Rows(row_r).Cells("Column9").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem23"))
+                                        End If
                                     End If
                                 End If
 
@@ -1789,14 +1785,13 @@ Partial Public Class Form43
                                 unt_i = 2
                                 get_qqq1(Val(data_row3.Item("trem34")), Val(data_row3.Item("trem41")), Val(data_row3.Item("trem42")), Val(data_row3.Item("trem43")), Val(data_row3.Item("trem44")), Val(data_row3.Item("trem45")), Val(data_row3.Item("trem46")), Val(data_row3.Item("trem47")), Val(data_row3.Item("trem48")), Val(data_row3.Item("trem49")), Val(data_row3.Item("trem50")), Val(data_row3.Item("trem51")), Val(data_row3.Item("trem52")), Val(data_row3.Item("trem53")), Val(Val(data_row3.Item("trem55"))), Val(data_row3.Item("trem55")), Val(data_row3.Item("sub1")), Val(data_row3.Item("sub2")), Val(data_row3.Item("trem35")))
                                 ' The single-unit modes of this branch still apply the stock
-                                ' filter. The prices below, however, are copied raw from trem12 to
-                                ' trem17 without the percentage rule used everywhere else in this
-                                ' handler.
+                                ' filter. The prices below use trem12 to trem17 with the
+                                ' percentage rule used everywhere else in this handler.
                                 If RadioButton2.Checked = True Or (RadioButton1.Checked = True And qqq_i > 0) Then
                                     row_r = row_r + 1
                                     DataGridView1.Rows(row_r).Cells("Column53").Value = True
                                     ' Second-unit-only rows of this pass carry the name, trem10
-                                    ' and the raw trem12 to trem17 prices.
+                                    ' and the trem12 to trem17 prices.
                                     DataGridView1.Rows(row_r).Cells("Column54").Value = data_row3.Item("trem10")
 
                                     'اسم الصنف
@@ -1807,17 +1802,17 @@ Partial Public Class Form43
                                     DataGridView1.Rows(row_r).Cells("Column2").Value = data_row3.Item("unite2")
 
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column4").Value = data_row3.Item("trem12")
+                                    DataGridView1.Rows(row_r).Cells("Column4").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem12"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column5").Value = data_row3.Item("trem13")
+                                    DataGridView1.Rows(row_r).Cells("Column5").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem13"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column6").Value = data_row3.Item("trem14")
+                                    DataGridView1.Rows(row_r).Cells("Column6").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem14"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column7").Value = data_row3.Item("trem15")
+                                    DataGridView1.Rows(row_r).Cells("Column7").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem15"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column8").Value = data_row3.Item("trem16")
+                                    DataGridView1.Rows(row_r).Cells("Column8").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem16"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column9").Value = data_row3.Item("trem17")
+                                    DataGridView1.Rows(row_r).Cells("Column9").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem17"))
                                 End If
 
                             ElseIf ComboBox2.Text = "الوحدة الثالثة" Then
@@ -1826,13 +1821,12 @@ Partial Public Class Form43
 
 
                                 ' The third-unit mode works the same way: the stock filter
-                                ' applies, and trem18 to trem23 are copied without Val and without
-                                ' the pricing check.
+                                ' applies, and trem18 to trem23 go through the pricing check.
                                 If RadioButton2.Checked = True Or (RadioButton1.Checked = True And qqq_i > 0) Then
                                     row_r = row_r + 1
                                     DataGridView1.Rows(row_r).Cells("Column53").Value = True
                                     ' Third-unit-only rows of this pass carry the name, trem11 and
-                                    ' the raw trem18 to trem23 prices.
+                                    ' the trem18 to trem23 prices.
                                     DataGridView1.Rows(row_r).Cells("Column54").Value = data_row3.Item("trem11")
 
                                     'اسم الصنف
@@ -1842,17 +1836,17 @@ Partial Public Class Form43
                                     'الوحدة
                                     DataGridView1.Rows(row_r).Cells("Column2").Value = data_row3.Item("unite3")
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column4").Value = data_row3.Item("trem18")
+                                    DataGridView1.Rows(row_r).Cells("Column4").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem18"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column5").Value = data_row3.Item("trem19")
+                                    DataGridView1.Rows(row_r).Cells("Column5").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem19"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column6").Value = data_row3.Item("trem20")
+                                    DataGridView1.Rows(row_r).Cells("Column6").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem20"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column7").Value = data_row3.Item("trem21")
+                                    DataGridView1.Rows(row_r).Cells("Column7").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem21"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column8").Value = data_row3.Item("trem22")
+                                    DataGridView1.Rows(row_r).Cells("Column8").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem22"))
                                     '-----------------------------------------------------------
-                                    DataGridView1.Rows(row_r).Cells("Column9").Value = data_row3.Item("trem23")
+                                    DataGridView1.Rows(row_r).Cells("Column9").Value = unit_price(data_row3.Item("pricing"), data_row3.Item("trem23"))
                                 End If
                             End If
                             ' Progress follows this pass's fetched count. The Finally block resets
@@ -2532,4 +2526,12 @@ Partial Public Class Form43
 
         End Try
     End Sub
+
+    ' Applies the same pricing rule as the other unit rows: a plain price when pricing is 0,
+    ' otherwise a percentage on mmed_ii, with a zero percentage giving a zero price.
+    Private Function unit_price(ByVal pricing As Object, ByVal v As Object) As Double
+        If pricing = 0 Then Return Val(v)
+        If Val(v) = 0 Then Return 0
+        Return mmed_ii + (Val(v) * mmed_ii) / 100
+    End Function
 End Class
