@@ -70,7 +70,7 @@ Public Class Form52
         End Try
 
     End Sub
-    Sub insert_record(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String)
+    Function insert_record(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String) As Boolean
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         ' There is no column list, so the nine values fill the table's non-identity columns in
@@ -84,13 +84,15 @@ Public Class Form52
         Try
             oCmd.Connection.Open()
             ss.ExecuteNonQuery()
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2124")
+            Return False
         Finally
             oCmd.Connection.Close()
         End Try
 
-    End Sub
+    End Function
 
     Sub insert_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t22 As Integer, ByVal t7 As String, t8 As Integer, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t23 As Integer, ByVal t24 As Integer)
         Dim oCmd0 As New SqlCommand("", oCmd.Connection)
@@ -199,6 +201,8 @@ Public Class Form52
             ' A new currency starts with a parity rate of 1.
             TextBox2.Text = "1"
             TextBox3.Text = ""
+            TextBox4.Text = ""
+            TextBox5.Text = ""
             TextBox1.Focus()
             ToolStripButton3.Enabled = False
             ' Clearing old_na switches Save to insert mode, and Delete stays disabled until a row
@@ -261,7 +265,7 @@ Public Class Form52
                     TextBox1.SelectAll()
                     Exit Sub
                 End If
-                Savee()
+                If Not Savee() Then Exit Sub
                 ' This resets the form for the next entry, and the list is then reloaded again
                 ' below.
                 ToolStripButton1_Click(sender, e)
@@ -292,7 +296,7 @@ Public Class Form52
                     serer = CInt(Val(Label4.Text))
                 End If
 
-                updatee(serer)
+                If Not updatee(serer) Then Exit Sub
             End If
 
             MsgBox("تمت عملية الحفظ بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -303,16 +307,17 @@ Public Class Form52
         End Try
 
     End Sub
-    Sub Savee()
+    Function Savee() As Boolean
         Try
 
-            insert_record("currency", TextBox1.Text.Trim, "0", TextBox2.Text.Trim, TextBox3.Text.Trim, "", "", "", TextBox5.Text.Trim, TextBox4.Text.Trim)
+            Return insert_record("currency", TextBox1.Text.Trim, "0", TextBox2.Text.Trim, TextBox3.Text.Trim, "", "", "", TextBox5.Text.Trim, TextBox4.Text.Trim)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A2118")
+            Return False
         End Try
 
-    End Sub
+    End Function
 
     Sub lod_v()
         Try
@@ -342,7 +347,7 @@ Public Class Form52
     ''' The row is found by the old name, not the new one. The update happens only when exactly one
     ''' row has that name; otherwise nothing is written.
     ''' </summary>
-    Sub updatee(ByVal t1 As Integer)
+    Function updatee(ByVal t1 As Integer) As Boolean
         Try
 
             strSQL = "select * from currency where cname = @cname"
@@ -369,15 +374,17 @@ Public Class Form52
                 End If
                 ' t1 is the serial chosen in ToolStripButton2_Click, so the row is matched by
                 ' serial even when its name changes.
-                update_record1("currency", TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, CStr(t1), TextBox5.Text.Trim, TextBox4.Text.Trim)
+                Return update_record1("currency", TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, CStr(t1), TextBox5.Text.Trim, TextBox4.Text.Trim)
             End If
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A2121")
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
-    Sub update_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String)
+    Function update_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String) As Boolean
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         ' The parameters are bound by name, so the order of the Add calls does not matter. @t4
@@ -393,12 +400,14 @@ Public Class Form52
         Try
             oCmd.Connection.Open()
             ss.ExecuteNonQuery()
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2120")
+            Return False
         Finally
             oCmd.Connection.Close()
         End Try
-    End Sub
+    End Function
     Sub update_record11(ByVal table_name As String, ByVal t1 As String, ByVal t2 As Integer)
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
