@@ -244,7 +244,7 @@ Partial Public Class Form56
                 ListBox6.SetSelected(0, True)
                 ListBox6.Visible = False
                 TextBox9.Text = ListBox6.SelectedItem
-                sfraction(TextBox9.Text.Trim, TextBox19.Text.Trim)
+                sfraction1(TextBox9.Text.Trim, TextBox19.Text.Trim)
             End If
         End If
     End Sub
@@ -255,7 +255,7 @@ Partial Public Class Form56
                 ListBox11.SetSelected(0, True)
                 ListBox11.Visible = False
                 TextBox13.Text = ListBox11.SelectedItem
-                sfraction(TextBox13.Text.Trim, TextBox19.Text.Trim)
+                sfraction1(TextBox13.Text.Trim, TextBox19.Text.Trim)
             End If
         End If
     End Sub
@@ -266,7 +266,7 @@ Partial Public Class Form56
                 ListBox12.SetSelected(0, True)
                 ListBox12.Visible = False
                 TextBox14.Text = ListBox12.SelectedItem
-                sfraction(TextBox14.Text.Trim, TextBox19.Text.Trim)
+                sfraction1(TextBox14.Text.Trim, TextBox19.Text.Trim)
             End If
         End If
     End Sub
