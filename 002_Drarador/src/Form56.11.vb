@@ -203,6 +203,7 @@ Partial Public Class Form56
                         ' ListBox3 and ListBox9 are filled in step, so a name and its unit share
                         ' an index. The double-click handlers read ListBox9 by the ListBox3 or
                         ' ListBox7 index.
+                        ListBox9.Items.Clear()
                         For f = 0 To col
                             Dim dr22 As DataRow = ds22.Tables("treetable1").Rows(f)
                             ListBox3.Items.Add(dr22("mcom"))
@@ -277,6 +278,7 @@ Partial Public Class Form56
 
                             End If
 
+                            ListBox9.Items.Clear()
                             For f = 0 To col
                                 Dim dr122 As DataRow = ds122.Tables("treetable1").Rows(f)
                                 ListBox3.Items.Add(dr122("mcom"))
@@ -347,6 +349,7 @@ Partial Public Class Form56
                             TextBox10.Text = wh12
                             Exit Sub
                         End If
+                        ListBox9.Items.Clear()
                         For f = 0 To col
                             Dim dr122 As DataRow = ds122.Tables("treetable1").Rows(f)
                             ListBox3.Items.Add(dr122("mcom"))
@@ -466,19 +469,19 @@ Partial Public Class Form56
     End Sub
 
     Private Sub Label81_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label81.MouseMove
-        Label81.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label81.Font = actFontU
     End Sub
 
     Private Sub Label119_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label119.MouseMove
-        Label119.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label119.Font = actFontU
     End Sub
 
     Private Sub Label84_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label84.MouseMove
-        Label84.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label84.Font = actFontU
     End Sub
 
     Private Sub Label120_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label120.MouseMove
-        Label120.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label120.Font = actFontU
     End Sub
 
     ''' <summary>
@@ -486,13 +489,13 @@ Partial Public Class Form56
     ''' wired to Label121_MouseMove.
     ''' </summary>
     Private Sub Label85_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Label81.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
-        Label84.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+        Label81.Font = linkFont
+        Label84.Font = linkFont
     End Sub
 
     Private Sub Label121_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label85.MouseMove
-        Label119.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
-        Label120.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+        Label119.Font = linkFont
+        Label120.Font = linkFont
     End Sub
 
     ''' <summary>
@@ -591,7 +594,6 @@ Skip:
             DataGrid3.Item(flaa1, 4) = 0
             DataGrid3.Item(flaa1, 5) = 0
             DataGrid3.Item(flaa1, 6) = ComboBox3.Text
-            call_mat(DataGrid1.Item(flaa1, 0), flaa1)
         Catch ex As Exception
             GroupBox14.Visible = False
             DataGrid3.Enabled = True
