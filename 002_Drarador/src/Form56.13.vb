@@ -252,7 +252,8 @@ Partial Public Class Form56
                         End If
 
                         ' Several matches: names go to ListBox7 and units to ListBox9 in the same
-                        ' loop. Only ListBox7 is cleared before the lookup.
+                        ' loop. ListBox9 is cleared first so a unit shares its name's index.
+                        ListBox9.Items.Clear()
                         For I = 0 To drf3.Tables(0).Rows.Count - 1
                             dr = drf3.Tables(0).Rows(I)
                             ListBox7.Items.Add(dr("mcom"))
@@ -345,6 +346,7 @@ Partial Public Class Form56
 
                             End If
 
+                            ListBox9.Items.Clear()
                             For I = 0 To drf1.Tables(0).Rows.Count - 1
                                 dr = drf1.Tables(0).Rows(I)
                                 ListBox7.Items.Add(dr("mcom"))
@@ -432,6 +434,7 @@ Partial Public Class Form56
 
                         End If
 
+                        ListBox9.Items.Clear()
                         For I = 0 To drf1.Tables(0).Rows.Count - 1
                             dr = drf1.Tables(0).Rows(I)
                             ListBox7.Items.Add(dr("mcom"))
@@ -707,6 +710,7 @@ Partial Public Class Form56
                             Exit Sub
                         End If
 
+                        ListBox9.Items.Clear()
                         For I = 0 To drf3.Tables(0).Rows.Count - 1
                             dr = drf3.Tables(0).Rows(I)
                             ListBox7.Items.Add(dr("mcom"))
@@ -804,6 +808,7 @@ Partial Public Class Form56
 
                             End If
 
+                            ListBox9.Items.Clear()
                             For I = 0 To drf1.Tables(0).Rows.Count - 1
                                 dr = drf1.Tables(0).Rows(I)
                                 ListBox7.Items.Add(dr("mcom"))
@@ -892,6 +897,7 @@ Partial Public Class Form56
 
                         End If
 
+                        ListBox9.Items.Clear()
                         For I = 0 To drf1.Tables(0).Rows.Count - 1
                             dr = drf1.Tables(0).Rows(I)
                             ListBox7.Items.Add(dr("mcom"))
@@ -944,9 +950,13 @@ Partial Public Class Form56
             ' Label12 and Label101 are added as numbers through Val, so an empty label counts as
             ' 0.
             Label20.Text = Val(Label12.Text) + Val(Label101.Text) 'tva total de a payer
-            ' Label117, Label116 and Label115 are overwritten only further down, so this sum uses
-            ' the values they held after the previous event. Moving the copies at 878-881 above
-            ' this line changes the total.
+            ' These copies feed the sum just below on this same event.
+            Label44.Text = Label9.Text
+            Label117.Text = Label44.Text
+            Label116.Text = Label12.Text
+            Label115.Text = Label101.Text
+            ' Label117, Label116 and Label115 are refreshed just above, so this sum uses the
+            ' current values.
             Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
 
             ' Label109 now holds the grand total. On the next event in this branch, the step after
@@ -956,11 +966,6 @@ Partial Public Class Form56
             Label20.Text = Val(Label12.Text) + Val(Label101.Text) 'tva total de a payer
             ' Label56 repeats the grand total just placed in Label114.
             Label56.Text = Label114.Text
-            ' These copies feed the sum at 872 on the next event, not on this one.
-            Label44.Text = Label9.Text
-            Label117.Text = Label44.Text
-            Label116.Text = Label12.Text
-            Label115.Text = Label101.Text
 
             ' fin avec tva
         End If
