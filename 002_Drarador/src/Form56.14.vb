@@ -243,11 +243,12 @@ Partial Public Class Form56
                     Exit Sub
 
                 Else
-                    ' Unlike the column lookups, this branch has no exact-match check. Several
-                    ' matches always open the picker.
+                    ' If the name already equals a match, the picker stays closed and the totals
+                    ' run. Otherwise several matches open the picker.
                     For j = 0 To t4
                         Dim DTrow2 As DataRow
                         DTrow2 = DS4.Tables("treetable").Rows(j)
+                        If ly = DTrow2("acom") Then GoTo 10
                         ListBox4.Items.Add(DTrow2("acom"))
                     Next
                     DataGrid2.Enabled = False
@@ -272,15 +273,14 @@ Partial Public Class Form56
                 ' kept, and lin2 shrinks by one for the next pass.
                 lin2 -= 1
             End Try
+            ' Label12 is overwritten first, so Label20, Label116 and Label114 below use the sum
+            ' just computed.
+            Label12.Text = sum
             Label20.Text = Val(Label12.Text) + Val(Label101.Text)
             Label44.Text = Label9.Text
             Label117.Text = Label44.Text
             Label116.Text = Label12.Text
             Label115.Text = Label101.Text
-            ' Label12 is overwritten only here, so Label20 and Label116 above were given its
-            ' previous value. Label114 is therefore Label9 plus the old Label12 plus Label101, not
-            ' the sum just computed.
-            Label12.Text = sum
 
             Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
             Label109.Text = Label114.Text
@@ -439,7 +439,7 @@ Partial Public Class Form56
                     For j = 0 To t4
                         Dim DTrow2 As DataRow
                         DTrow2 = DS4.Tables("treetable").Rows(j)
-
+                        If sss = DTrow2("acom") Then GoTo 10
                         ListBox10.Items.Add(DTrow2("acom"))
                     Next
                     DataGrid6.Enabled = False
@@ -463,14 +463,14 @@ Partial Public Class Form56
                 lin4 = lin4 - 1
             End Try
 
+            ' Label101 is overwritten before Label20 and Label115 copy it, so Label114 uses the
+            ' new sum. This mirrors DataGrid2 writing into Label12.
+            Label101.Text = sum2
             Label20.Text = Val(Label12.Text) + Val(Label101.Text)
             Label44.Text = Label9.Text
             Label117.Text = Label44.Text
             Label116.Text = Label12.Text
             Label115.Text = Label101.Text
-            ' Label101 is overwritten only after Label20 and Label115 copied it, so Label114 uses
-            ' the previous Label101. This mirrors DataGrid2 writing into Label12.
-            Label101.Text = sum2
             Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
             Label109.Text = Label114.Text
             Label56.Text = Label114.Text
@@ -627,22 +627,22 @@ Partial Public Class Form56
     ''' Hover styling: the link grows to 14 point bold and underlined.
     ''' </summary>
     Private Sub Label90_MouseMove(sender As Object, e As MouseEventArgs) Handles Label90.MouseMove
-        Label90.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label90.Font = actFontU
     End Sub
     Private Sub Label83_MouseMove(sender As Object, e As MouseEventArgs) Handles Label83.MouseMove
-        Label83.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label83.Font = actFontU
     End Sub
     ''' <summary>
     ''' Moving over Label91 undoes the hover styling of Label90 and Label83. The picker code calls
     ''' it to reset both links.
     ''' </summary>
     Private Sub Label91_MouseMove(sender As Object, e As MouseEventArgs) Handles Label91.MouseMove
-        Label90.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
-        Label83.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+        Label90.Font = linkFont
+        Label83.Font = linkFont
     End Sub
     Private Sub Label124_MouseMove(sender As Object, e As MouseEventArgs) Handles Label124.MouseMove
-        Label123.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
-        Label122.Font = New Font("Traditional Arabic", 13, FontStyle.Regular)
+        Label123.Font = linkFont
+        Label122.Font = linkFont
     End Sub
     ''' <summary>
     ''' Searches treetable1 for accounts whose mcom contains the typed text. When ComboBox4 has
