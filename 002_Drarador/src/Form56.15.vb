@@ -111,15 +111,15 @@ Partial Public Class Form56
         End Try
     End Sub
     ''' <summary>
-    ''' Reads every billx row to take first_num and last_num from the first and last rnumber as
-    ''' returned; the query sets no order. An empty table sets both to 0.
+    ''' Reads every billx row to take first_num and last_num from the first and last rnumber,
+    ''' ordered by rnumber. An empty table sets both to 0.
     ''' </summary>
     Private Sub get_allnumbers()
         Try
             Dim SQL As String
             Dim MyData10 As DataRow
             Dim MyDataSet10 As New DataSet
-            SQL = ("select * from billx")
+            SQL = ("select * from billx order by rnumber asc")
             Dim da As New SqlClient.SqlDataAdapter(SQL, CSUD)
             MyDataSet10 = New DataSet
             da.Fill(MyDataSet10)
@@ -187,9 +187,8 @@ Partial Public Class Form56
             ' with several matches the last one is used.
             MyData = MyDataSet.Tables(0).Rows(count)
 
-            ' Every field this block writes is written again after End If from the same row; only
-            ' the Label60, Label63 and Label62 states stay, and only when rmade is neither 1 nor
-            ' 2.
+            ' Rows above urank get blank fields; the load in the Else branch runs only for the
+            ' other rows.
             If MyData("rnumber") > urank Then
                 Me.TextBox5.Text = ""
                 Me.Label48.Text = MyData("rname")
@@ -242,7 +241,7 @@ Partial Public Class Form56
                 Me.Label114.Text = Val(Me.Label117.Text) + Val(Me.Label116.Text) + Val(Me.Label115.Text)
                 Me.Label109.Text = Me.Label114.Text
                 Me.Label56.Text = Me.Label114.Text
-            End If
+            Else
             Me.TextBox5.Text = MyData("rd")
             Me.Label48.Text = MyData("rname")
             Me.TextBox6.Text = MyData("declaration")
@@ -308,6 +307,7 @@ Partial Public Class Form56
             Me.Label109.Text = Me.Label114.Text
             ' Label56 ends up with this computed total, replacing the stored rsum written above.
             Me.Label56.Text = Me.Label114.Text
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1544")
         End Try
@@ -355,10 +355,9 @@ Partial Public Class Form56
 
 
             MyDataSet = New DataSet
-            ' Label132 is advanced before the lookup, so when no bill has the new number the catch
-            ' runs with the label already moved on.
-            Label132.Text = Val(Label132.Text) + 1
-            k = Val(Label132.Text)
+            ' Numbers with no bill are skipped up to last_num; Label132 moves only once a bill is
+            ' read.
+            k = Val(Label132.Text) + 1
 
             SQL = "select * from billx where rnumber = @rnumber"
 
@@ -367,8 +366,21 @@ Partial Public Class Form56
             MyDataSet = New DataSet
             da.Fill(MyDataSet)
             Dim count As Integer = MyDataSet.Tables(0).Rows.Count - 1
+            Do While count < 0 And k < last_num
+                k = k + 1
+                da.SelectCommand.Parameters("@rnumber").Value = Modify_num(k)
+                MyDataSet = New DataSet
+                da.Fill(MyDataSet)
+                count = MyDataSet.Tables(0).Rows.Count - 1
+            Loop
 
             MyData = MyDataSet.Tables(0).Rows(count)
+            Label132.Text = k
+            jop = k
+            If jop = last_num Then
+                Label64.Enabled = False
+                Label65.Enabled = False
+            End If
 
             If MyData("rnumber") > urank Then
                 Me.TextBox5.Text = ""
@@ -414,7 +426,7 @@ Partial Public Class Form56
                 Me.Label114.Text = Val(Me.Label117.Text) + Val(Me.Label116.Text) + Val(Me.Label115.Text)
                 Me.Label109.Text = Me.Label114.Text
                 Me.Label56.Text = Me.Label114.Text
-            End If
+            Else
             Me.TextBox5.Text = MyData("rd")
             Me.Label48.Text = MyData("rname")
             Me.TextBox6.Text = MyData("declaration")
@@ -476,6 +488,7 @@ Partial Public Class Form56
             Me.Label114.Text = Val(Me.Label117.Text) + Val(Me.Label116.Text) + Val(Me.Label115.Text)
             Me.Label109.Text = Me.Label114.Text
             Me.Label56.Text = Me.Label114.Text
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1545")
         End Try
