@@ -3,8 +3,9 @@ Partial Public Class Form56
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Moves to the previous bill. It lowers the number in Label132 by one, loads that bill's
-    ''' header, refills the four detail grids and recomputes the ratio and totals.
+    ''' Moves to the previous bill. It lowers the number in Label132 to the next lower stored
+    ''' bill, loads that bill's header, refills the four detail grids and recomputes the ratio
+    ''' and totals.
     ''' </summary>
     Private Sub Label66_Click(sender As Object, e As EventArgs) Handles Label66.Click
         Try
@@ -45,22 +46,33 @@ Partial Public Class Form56
             Dim ds As DataSet
             ds = New DataSet
             Dim row As DataRow
-            ' The number is lowered before the query runs. If the lookup fails, Label132 and the
-            ' label states keep their new values.
-            Label132.Text = Val(Label132.Text) - 1
-            i = Val(Label132.Text)
+            ' Numbers with no bill are skipped down to first_num; Label132 moves only once a bill
+            ' is read.
+            i = Val(Label132.Text) - 1
             Dim Str As String = "select * from billx where rnumber = @rnumber"
             Dim Adapt As New SqlDataAdapter(Str, CSUD)
             Adapt.SelectCommand.Parameters.AddWithValue("@rnumber", Modify_num(i))
             ds = New DataSet
             Adapt.Fill(ds)
-            ' If several rows match, the last one wins. With no rows, Rows(-1) throws and the
-            ' Catch below shows the message.
+            ' If several rows match, the last one wins.
             i2 = ds.Tables(0).Rows.Count - 1
+            Do While i2 < 0 And i > first_num
+                i = i - 1
+                Adapt.SelectCommand.Parameters("@rnumber").Value = Modify_num(i)
+                ds = New DataSet
+                Adapt.Fill(ds)
+                i2 = ds.Tables(0).Rows.Count - 1
+            Loop
             row = ds.Tables(0).Rows(i2)
+            Label132.Text = i
+            rnn = i
+            If rnn = first_num Then
+                Label66.Enabled = False
+                Label67.Enabled = False
+            End If
 
-            ' Rows above urank first get blank fields and grids filled for number 0. The load
-            ' after End If still runs for every row and overwrites those fields.
+            ' Rows above urank get blank fields and grids filled for number 0. The load in the
+            ' Else branch runs only for the other rows.
             If row.Item("rnumber") > urank Then
 
                 TextBox5.Text = ""
@@ -116,9 +128,9 @@ Partial Public Class Form56
                 Label109.Text = Label114.Text
                 ' This replaces whatever Label56 held before, including a stored rsum.
                 Label56.Text = Label114.Text
-            End If
+            Else
 
-            ' These values are loaded for every row, whether or not the urank block ran.
+            ' These values are loaded only for rows within urank.
             TextBox5.Text = row.Item("rd")
             Label48.Text = row.Item("rname")
             TextBox6.Text = row.Item("declaration")
@@ -154,8 +166,7 @@ Partial Public Class Form56
             Else
             End If
 
-            ' The grids are refilled for the target number, replacing any fill for number 0 from
-            ' the urank block.
+            ' The grids are filled for the target number.
             fill_in("smat", rnn)
             fill_in("sbon", rnn)
             fill_in("ranom", rnn)
@@ -193,6 +204,7 @@ Partial Public Class Form56
             Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
             Label109.Text = Label114.Text
             Label56.Text = Label114.Text
+            End If
 
         Catch ex As Exception
             ' Label67_Click shows the same caption code, so the caption alone does not tell the
@@ -202,8 +214,8 @@ Partial Public Class Form56
     End Sub
 
     ''' <summary>
-    ''' Jumps to the first bill. It sets Label132 to 1, loads that header, refills the grids for
-    ''' first_num and recomputes the ratio and totals.
+    ''' Jumps to the first bill. It sets Label132 to first_num, loads that header, refills the
+    ''' grids for first_num and recomputes the ratio and totals.
     ''' </summary>
     Private Sub Label67_Click(sender As Object, e As EventArgs) Handles Label67.Click
         Try
@@ -223,9 +235,8 @@ Partial Public Class Form56
             Dim ds As DataSet
             ds = New DataSet
             Dim row As DataRow
-            ' The header is always read for number 1, while the grids below are filled for
-            ' first_num.
-            Label132.Text = 1
+            ' The header is read for first_num, the same number the grids below are filled for.
+            Label132.Text = first_num
             Dim idf As Integer = Val(Label132.Text)
             Dim Str As String = "select * from billx where rnumber = @rnumber"
             Dim Adapt As New SqlDataAdapter(Str, CSUD)
@@ -288,7 +299,7 @@ Partial Public Class Form56
                 Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
                 Label109.Text = Label114.Text
                 Label56.Text = Label114.Text
-            End If
+            Else
 
             TextBox5.Text = row.Item("rd")
             Label48.Text = row.Item("rname")
@@ -320,8 +331,7 @@ Partial Public Class Form56
 
             Else
             End If
-            ' This is the second fill of the grids in this handler, and its values are the ones
-            ' left on screen.
+            ' The grids are filled for first_num.
             fill_in("smat", first_num)
             fill_in("sbon", first_num)
             fill_in("ranom", first_num)
@@ -366,6 +376,7 @@ Partial Public Class Form56
             Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
             Label109.Text = Label114.Text
             Label56.Text = Label114.Text
+            End If
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1546")
@@ -475,7 +486,7 @@ Partial Public Class Form56
                 Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
                 Label109.Text = Label114.Text
                 Label56.Text = Label114.Text
-            End If
+            Else
 
             TextBox5.Text = row.Item("rd")
             Label48.Text = row.Item("rname")
@@ -549,6 +560,7 @@ Partial Public Class Form56
             Label114.Text = Val(Label117.Text) + Val(Label116.Text) + Val(Label115.Text)
             Label109.Text = Label114.Text
             Label56.Text = Label114.Text
+            End If
 
         Catch ex As Exception
             ' This handler has its own caption code, separate from the two navigation handlers.
