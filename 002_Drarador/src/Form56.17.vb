@@ -56,7 +56,7 @@ Partial Class Form56
     Private Sub Label103_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label103.MouseMove
         Dim e2 As System.Windows.Forms.MouseEventArgs
         Label49_MouseMove(sender, e2)
-        Label103.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label103.Font = tabFontU
 
     End Sub
 
@@ -135,9 +135,12 @@ Partial Class Form56
     End Sub
 
     Private Sub TextBox7_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
-        ' Total times quantity. Val always reads "." as the decimal point whatever the locale, so
-        ' 17.5 and "3" give 52.5, and "3x" counts as 3.
-        Label130.Text = Val(Label56.Text) * Val(TextBox7.Text)
+        ' Total times quantity. The total is read in the current locale, as it was written; Val
+        ' always reads "." as the decimal point for the quantity, so 17.5 and "3" give 52.5, and
+        ' "3x" counts as 3.
+        Dim total As Double
+        If Not Double.TryParse(Label56.Text, total) Then total = Val(Label56.Text)
+        Label130.Text = total * Val(TextBox7.Text)
     End Sub
 
 
