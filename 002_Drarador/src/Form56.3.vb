@@ -98,9 +98,9 @@ Partial Public Class Form56
             D6 = New DataSet()
             KKK5.Fill(D6)
             v = D6.Tables(0).Rows.Count - 1
-            ' With no materials the sub returns after abd was already cleared. Label125, Label36
-            ' and DataGrid5 then keep showing the previous result.
-            If v < 0 Then Exit Sub
+            ' With no materials the sub returns after abd was already cleared. Label125 and Label36
+            ' are set to 0 and DataGrid5 is emptied first.
+            If v < 0 Then Label125.Text = 0 : Label36.Text = Label125.Text : DataGrid5.DataSource = Nothing : Exit Sub
             For j = 0 To v
                 d2 = D6.Tables(0).Rows(j)
                 DA6 = d2.Item("material")
@@ -257,37 +257,43 @@ Partial Public Class Form56
     ''' this first and then underlines itself, so only the label under the pointer is underlined.
     ''' </summary>
     Private Sub Label49_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label49.MouseMove
-        Label47.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label50.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label51.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label52.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label53.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
+        Label47.Font = tabFont
+        Label50.Font = tabFont
+        Label51.Font = tabFont
+        Label52.Font = tabFont
+        Label53.Font = tabFont
     End Sub
+
+    Private ReadOnly tabFont As New Font("Traditional Arabic", 11, FontStyle.Bold)
+    Private ReadOnly tabFontU As New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+    Private ReadOnly actFont As New Font("Traditional Arabic", 14, FontStyle.Bold)
+    Private ReadOnly actFontU As New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    Private ReadOnly linkFont As New Font("Traditional Arabic", 13, FontStyle.Regular)
 
     Private Sub Label47_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label47.MouseMove
         ' This call must come before the underline line, or the reset would remove the underline.
         Label49_MouseMove(sender, Nothing)
-        Label47.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label47.Font = tabFontU
     End Sub
 
     Private Sub Label50_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label50.MouseMove
         Label49_MouseMove(sender, Nothing)
-        Label50.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label50.Font = tabFontU
     End Sub
 
     Private Sub Label51_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label51.MouseMove
         Label49_MouseMove(sender, Nothing)
-        Label51.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label51.Font = tabFontU
     End Sub
 
     Private Sub Label52_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label52.MouseMove
         Label49_MouseMove(sender, Nothing)
-        Label52.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label52.Font = tabFontU
     End Sub
 
     Private Sub Label53_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label53.MouseMove
         Label49_MouseMove(sender, Nothing)
-        Label53.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label53.Font = tabFontU
     End Sub
 
     Private Sub Label29_Click(sender As System.Object, e As System.EventArgs) Handles Label29.Click
@@ -408,27 +414,27 @@ Partial Public Class Form56
 
     Private Sub Label29_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label29.MouseMove
         PictureBox2_MouseMove(sender, e)
-        Label29.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label29.Font = actFontU
     End Sub
 
     Private Sub Label30_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label30.MouseMove
         PictureBox2_MouseMove(sender, e)
-        Label30.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label30.Font = actFontU
     End Sub
 
     Private Sub Label31_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label31.MouseMove
         PictureBox2_MouseMove(sender, e)
-        Label31.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label31.Font = actFontU
     End Sub
 
     Private Sub Label32_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label32.MouseMove
         PictureBox2_MouseMove(sender, e)
-        Label32.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label32.Font = actFontU
     End Sub
 
     Private Sub Label33_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label33.MouseMove
         PictureBox2_MouseMove(sender, e)
-        Label33.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label33.Font = actFontU
     End Sub
 
     ''' <summary>
@@ -436,11 +442,11 @@ Partial Public Class Form56
     ''' before underlining themselves.
     ''' </summary>
     Private Sub PictureBox2_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox2.MouseMove
-        Label29.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label30.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label31.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label32.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label33.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        Label29.Font = actFont
+        Label30.Font = actFont
+        Label31.Font = actFont
+        Label32.Font = actFont
+        Label33.Font = actFont
     End Sub
 
     Private Sub MenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles MenuItem2.Click
