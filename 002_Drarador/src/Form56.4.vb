@@ -252,6 +252,7 @@ Partial Public Class Form56
                     ProgressBar1.Value = 60
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Drarador 05")
+                    Exit Sub
                 Finally
                     oCmd.Connection.Close()
                 End Try
@@ -618,6 +619,7 @@ Partial Public Class Form56
                         End If
 
                     End If
+                    If TextBox1.Text <> "" Then TextBox1.Text = jnumber
                     ProgressBar1.Value = 80
 
                 Catch SqlEx1 As Exception
