@@ -412,6 +412,7 @@ Partial Public Class Form56
             ocmd1.ExecuteNonQuery()
         Catch em As Exception
             MsgBox(em.Message, MsgBoxStyle.Exclamation, "DorroRio - A1502")
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
