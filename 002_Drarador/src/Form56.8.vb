@@ -6,6 +6,9 @@ Imports System.Management
 Partial Public Class Form56
     Inherits System.Windows.Forms.Form
 
+    Private ReadOnly labelFontUnderline As New Font("Traditional Arabic", 11, FontStyle.Underline Or FontStyle.Bold)
+    Private ReadOnly labelFontBold As New Font("Traditional Arabic", 11, FontStyle.Bold)
+
     ''' <summary>
     ''' Closes the order panel and clears order_kind back to 0.
     ''' </summary>
@@ -16,12 +19,12 @@ Partial Public Class Form56
 
     Private Sub Label95_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label95.MouseMove
         Label98_MouseMove(sender, Nothing)
-        Label95.Font = New Font("Traditional Arabic", 11, FontStyle.Underline Or FontStyle.Bold)
+        Label95.Font = labelFontUnderline
     End Sub
 
     Private Sub Label96_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label96.MouseMove
         Label98_MouseMove(sender, Nothing)
-        Label96.Font = New Font("Traditional Arabic", 11, FontStyle.Underline Or FontStyle.Bold)
+        Label96.Font = labelFontUnderline
     End Sub
 
     ''' <summary>
@@ -29,8 +32,8 @@ Partial Public Class Form56
     ''' ends up underlined. The event arguments are not read, which is why callers pass Nothing.
     ''' </summary>
     Private Sub Label98_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label98.MouseMove
-        Label95.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label96.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
+        Label95.Font = labelFontBold
+        Label96.Font = labelFontBold
     End Sub
 
     Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
@@ -274,6 +277,7 @@ Partial Public Class Form56
 
             Catch ex As System.Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
             End Try
             r3 = data_set.Tables(0).Rows(i)
             ' A null schek makes CInt throw, and the outer handler reports it and exits. Only the
