@@ -30,7 +30,8 @@ Partial Public Class Form56
             Dim mat_name, sql1, da_, mmed, unite, selectsred As String
             Dim count, c_siz As Integer
             Dim myrowred As DataRow
-            Dim ksumma, i_, c_amo, sum3 As Integer
+            Dim i_, c_amo As Integer
+            Dim ksumma, sum3 As Decimal
             Dim myrowred2, myrowred3, myrowred4 As DataRow
             Dim y, coded As String
 
@@ -55,14 +56,15 @@ Partial Public Class Form56
                     mydata = New DataSet
                     a2.Fill(mydata)
                     count = mydata.Tables(0).Rows.Count - 1
-                    ' An empty item table makes count -1, so Rows(-1) throws. The catch reports
-                    ' A1520 and the remaining items are not processed.
+                    ' An empty item table has no cost yet, so that item is left as it is and the
+                    ' remaining items are still processed.
+                    If count < 0 Then Continue For
                     myrowred2 = mydata.Tables(0).Rows(count)
                     mmed = myrowred2("mmed")
                     unite = myrowred2("unite")
 
-                    ' Both values are strings, and the Double product is stored in an Integer with
-                    ' round-half-to-even. So 3 × 2.5 = 7.5 becomes 8, and 5 × 0.5 = 2.5 becomes 2.
+                    ' Both values are strings, and the Double product is kept as a Decimal, so
+                    ' 3 × 2.5 gives 7.5 and 5 × 0.5 gives 2.5.
                     ksumma = da_ * mmed
 
                     ' The stock row is deleted and inserted again so it carries the refreshed
@@ -152,9 +154,9 @@ Partial Public Class Form56
 
             End If
             If (tablename <> "sbon") And (tablename <> "ranom") And (tablename <> "spromat") Then
-                ' lin > 0 needs at least two rows, so a single row is never repriced here.
+                ' lin >= 0 needs at least one row.
                 ' wanttosum is reset so the repricing runs once per request.
-                If lin > 0 Then
+                If lin >= 0 Then
                     If wanttosum = 2 Then
                         For I = 0 To lin
                             myrowred = data_set.Tables(0).Rows(I)
