@@ -72,7 +72,8 @@ Partial Public Class Form57
                     Sppr(i5, kk18)
                     ProgressBar1.Value = ppr
                     ' DoEvents lets the form repaint the bar during the loop. It also lets other
-                    ' events on this form, such as a second click, run in the middle of the loop.
+                    ' events on this form run in the middle of the loop; ButtonX1 stays disabled
+                    ' meanwhile, so a second click cannot start another import.
                     Application.DoEvents()
                     ' The values are passed by position, so this list must follow
                     ' insert_record171's parameter order exactly: bill1 through bill157 come after
