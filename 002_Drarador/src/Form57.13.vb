@@ -27,7 +27,7 @@ Partial Public Class Form57
                 If RadioButton18.Checked = True Then
                     strSQL18 = "select * from bill2 where bill40 >= @bill40 and bill31='1' or bill31='2' order by bnumber"
                 ElseIf RadioButton19.Checked = True Then
-                    strSQL18 = "select * from bill2 where bill40 >= @bill40 and bill31='1' and bdate >= @strtdate and bdate <= @enddate or bill31='2' and bdate >= @strtdate and bdate <= @enddate order by bnumber"
+                    strSQL18 = "select * from bill2 where bill40 >= @bill40 and (bill31='1' and bdate >= @strtdate and bdate <= @enddate or bill31='2' and bdate >= @strtdate and bdate <= @enddate) order by bnumber"
 
                 End If
 
