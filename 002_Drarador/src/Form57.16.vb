@@ -95,6 +95,8 @@ Partial Public Class Form57
             oAdapter.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1559")
+        Finally
+            oCmd.Connection.Close()
         End Try
     End Sub
 
@@ -181,7 +183,14 @@ Partial Public Class Form57
     End Sub
 
     Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
-        Process1_Exited(sender, e)
+        ' The copy loops call DoEvents and share the form's fields, so the button is disabled until
+        ' the import ends and a second click cannot start one inside another.
+        ButtonX1.Enabled = False
+        Try
+            Process1_Exited(sender, e)
+        Finally
+            ButtonX1.Enabled = True
+        End Try
     End Sub
 
 End Class
