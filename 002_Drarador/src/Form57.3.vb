@@ -62,13 +62,13 @@ Partial Public Class Form57
     End Sub
     Private Sub mklfaa()
         Try
-            ' The local table is cleared before the source is read, so a failed read or insert
-            ' leaves it empty or partly filled.
-            delet_record1("mklfa")
+            ' The local table is cleared after the source is read, so a failed insert
+            ' leaves it partly filled.
             strSQL13 = "select * from mklfa"
             data_adapter13 = New SqlDataAdapter(strSQL13, CSSD)
             data_set13 = New DataSet
             data_adapter13.Fill(data_set13)
+            delet_record1("mklfa")
             ' kk13 is the last row index; an empty result gives -1 and the loop does not run.
             kk13 = data_set13.Tables(0).Rows.Count() - 1
             For i5 = 0 To kk13
@@ -114,13 +114,16 @@ Partial Public Class Form57
                 data_row20 = data_set20.Tables(0).Rows(i5)
                 Sppr(i5, kk20)
                 ProgressBar1.Value = ppr
-                ' CStr on a DBNull field throws, which ends the loop in the Catch; rows inserted
-                ' before it stay. Unlike mklfaa, values are not trimmed.
-                insert_record12("strmov", CStr(data_row20("strmov1")), CStr(data_row20("strmov2")), CStr(data_row20("strmov3")), CStr(data_row20("strmov4")), CStr(data_row20("strmov5")), CStr(data_row20("strmov6")), CStr(data_row20("strmov7")), CStr(data_row20("strmov8")), CStr(data_row20("strmov9")), CStr(data_row20("strmov10")), CStr(data_row20("strmov11")), CStr(data_row20("strmov12")), CStr(data_row20("strmov13")), CStr(data_row20("strmov14")), CStr(data_row20("strmov15")), CStr(data_row20("strmov16")), CStr(data_row20("strmov17")), CStr(data_row20("strmov18")), CStr(data_row20("strmov19")), CStr(data_row20("strmov20")))
+                ' A DBNull field is sent as an empty string. Unlike mklfaa, values are not trimmed.
+                insert_record12("strmov", StrOrEmpty(data_row20("strmov1")), StrOrEmpty(data_row20("strmov2")), StrOrEmpty(data_row20("strmov3")), StrOrEmpty(data_row20("strmov4")), StrOrEmpty(data_row20("strmov5")), StrOrEmpty(data_row20("strmov6")), StrOrEmpty(data_row20("strmov7")), StrOrEmpty(data_row20("strmov8")), StrOrEmpty(data_row20("strmov9")), StrOrEmpty(data_row20("strmov10")), StrOrEmpty(data_row20("strmov11")), StrOrEmpty(data_row20("strmov12")), StrOrEmpty(data_row20("strmov13")), StrOrEmpty(data_row20("strmov14")), StrOrEmpty(data_row20("strmov15")), StrOrEmpty(data_row20("strmov16")), StrOrEmpty(data_row20("strmov17")), StrOrEmpty(data_row20("strmov18")), StrOrEmpty(data_row20("strmov19")), StrOrEmpty(data_row20("strmov20")))
             Next i5
             ProgressBar1.Value = 0
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2517")
         End Try
     End Sub
+    Private Function StrOrEmpty(ByVal v As Object) As String
+        If IsDBNull(v) Then Return String.Empty
+        Return CStr(v)
+    End Function
 End Class
