@@ -29,12 +29,12 @@ Partial Public Class Form57
             data_adapter22 = New System.Data.SqlClient.SqlDataAdapter(strSQL22, CSSD)
             data_set22 = New DataSet()
             data_adapter22.Fill(data_set22)
-            ' kk22 is the last row index. An empty result gives -1, the loop body never runs, and
-            ' the target table is still emptied.
+            ' kk22 is the last row index. An empty result gives -1 and the loop body never runs.
             kk22 = data_set22.Tables(0).Rows.Count - 1
-            ' The target is emptied only after Fill has succeeded, so a failed read leaves it as
-            ' it was. A failure during the inserts leaves it partly refilled.
-            Call delet_record1("drarador006")
+            ' The target is emptied only after Fill has succeeded, when RadioButton23 is checked
+            ' and at least one row was read, so a failed or empty read leaves it as it was. A
+            ' failure during the inserts leaves it partly refilled.
+            If RadioButton23.Checked = True AndAlso kk22 >= 0 Then Call delet_record1("drarador006")
             For i5 = 0 To kk22
                 ' Fill with no table name creates a table named "Table". The lookup ignores case,
                 ' so this is the same table as Tables(0).
@@ -57,7 +57,7 @@ Partial Public Class Form57
              data_row22.Item("taa14"), data_row22.Item("taa15"),
              data_row22.Item("taa16"), data_row22.Item("taa17"),
                                      data_row22.Item("taa18"), data_row22.Item("taa19"),
-             data_row22.Item("taa20"), data_row22.Item("taa11"),
+             data_row22.Item("taa20"), data_row22.Item("taa21"),
              data_row22.Item("taa22"), data_row22.Item("taa23"),
                                      data_row22.Item("taa24"), data_row22.Item("taa25"),
              data_row22.Item("taa26"), data_row22.Item("taa27"),
@@ -111,8 +111,9 @@ Partial Public Class Form57
             data_set22 = New DataSet()
             data_adapter22.Fill(data_set22)
             kk22 = data_set22.Tables(0).Rows.Count - 1
-            ' The delete runs after Fill, so a failed read leaves drarador37 untouched.
-            Call delet_record1("drarador37")
+            ' The delete runs after Fill, only when RadioButton23 is checked and rows were read,
+            ' so a failed or empty read leaves drarador37 untouched.
+            If RadioButton23.Checked = True AndAlso kk22 >= 0 Then Call delet_record1("drarador37")
             For i5 = 0 To kk22
                 data_row22 = data_set22.Tables("table").Rows(i5)
                 Dim aa As Integer
@@ -131,7 +132,7 @@ Partial Public Class Form57
              data_row22.Item("taa14"), data_row22.Item("taa15"),
              data_row22.Item("taa16"), data_row22.Item("taa17"),
                                      data_row22.Item("taa18"), data_row22.Item("taa19"),
-             data_row22.Item("taa20"), data_row22.Item("taa11"),
+             data_row22.Item("taa20"), data_row22.Item("taa21"),
              data_row22.Item("taa22"), data_row22.Item("taa23"),
                                      data_row22.Item("taa24"), data_row22.Item("taa25"),
              data_row22.Item("taa26"), data_row22.Item("taa27"),
@@ -195,8 +196,9 @@ Partial Public Class Form57
             data_set22 = New DataSet()
             data_adapter22.Fill(data_set22)
             kk22 = data_set22.Tables(0).Rows.Count - 1
-            ' The delete runs after Fill, so a failed read leaves drarador39 untouched.
-            Call delet_record1("drarador39")
+            ' The delete runs after Fill, only when RadioButton23 is checked and rows were read,
+            ' so a failed or empty read leaves drarador39 untouched.
+            If RadioButton23.Checked = True AndAlso kk22 >= 0 Then Call delet_record1("drarador39")
             For i5 = 0 To kk22
                 data_row22 = data_set22.Tables("table").Rows(i5)
                 Dim aa As Integer
@@ -213,7 +215,7 @@ Partial Public Class Form57
              data_row22.Item("taa14"), data_row22.Item("taa15"),
              data_row22.Item("taa16"), data_row22.Item("taa17"),
                                      data_row22.Item("taa18"), data_row22.Item("taa19"),
-             data_row22.Item("taa20"), data_row22.Item("taa11"),
+             data_row22.Item("taa20"), data_row22.Item("taa21"),
              data_row22.Item("taa22"), data_row22.Item("taa23"),
                                      data_row22.Item("taa24"), data_row22.Item("taa25"),
              data_row22.Item("taa26"), data_row22.Item("taa27"),
