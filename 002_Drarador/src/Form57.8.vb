@@ -34,9 +34,9 @@ Partial Public Class Form57
             data_adapter22.Fill(data_set22)
             ' An empty result gives -1, so the loop below does not run.
             kk22 = data_set22.Tables(0).Rows.Count - 1
-            ' This runs whatever the selection and even when no rows were read, so the bill9
-            ' backup is emptied for an empty range too.
-            Call delet_record1("bill9")
+            ' Old backup rows are removed only when RadioButton23 is checked and at least one
+            ' row was read, so an empty selection leaves the bill9 backup as it was.
+            If RadioButton23.Checked = True AndAlso kk22 >= 0 Then Call delet_record1("bill9")
             For i5 = 0 To kk22
                 data_row22 = data_set22.Tables(0).Rows(i5)
                 Call Sppr(i5, kk22)
