@@ -8,6 +8,7 @@ Public Class Form58
     Dim kk2, kk4 As Integer
     Dim strSQL2, strSQL4, name2 As String
     Dim cost As Decimal
+    Dim update_failed As Boolean
 
     Public cr11 As Integer
     Public Sub color_datagrid()
@@ -325,6 +326,7 @@ Public Class Form58
             ' EndEdit commits the cell still being edited, so its value is included in the save.
             DataGridView1.EndEdit()
             Call lap_datagridveiw1()
+            update_failed = False
 
             ' The six price cells in columns 4 to 9 are written to the column set of the unit
             ' chosen now. Each row is matched by item name in column 1.
@@ -360,8 +362,10 @@ Public Class Form58
             Next
 
             ' update_record4 reports errors itself and does not rethrow, so a failed row does not
-            ' stop the others, and this message still appears.
-            MsgBox("تمت عملية التعديل بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
+            ' stop the others, and this message appears only when every row was written.
+            If Not update_failed Then
+                MsgBox("تمت عملية التعديل بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
+            End If
 
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2577")
@@ -398,6 +402,7 @@ Public Class Form58
             oCmd.Connection.Open()
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            update_failed = True
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2502")
         Finally
             oCmd.Connection.Close()
