@@ -139,7 +139,7 @@ Partial Public Class Form6
                     Dim balance As Decimal = Val(ListBox8.Items(2 * i)) ' رصيد مخصص
                     ProgressBar1.Value = 75
                     If balance = 0 Then
-                        Exit For
+                        Continue For
                     End If
                     Label63.Text = "تجاهل وتعديل"
                     If ListBox8.Items(2 * i + 1) = 1 Then
