@@ -122,6 +122,7 @@ Partial Public Class Form6
 
             Dim clearpool As New SqlConnection(m_ConnectString)
             clearpool.Open()
+            clearpool.Close()
 
             data_adapter = New SqlDataAdapter(cmdText, m_ConnectString)
             data_set = New DataSet
@@ -161,6 +162,7 @@ Partial Public Class Form6
 
             Dim clearpool111 As New SqlConnection(m_ConnectString)
             clearpool111.Open()
+            clearpool111.Close()
 
             Dim data_adapter111 As New SqlDataAdapter(cmdText111, m_ConnectString)
 
@@ -317,6 +319,7 @@ Partial Public Class Form6
 
         Dim clearpool As New SqlConnection(m_ConnectString)
         clearpool.Open()
+        clearpool.Close()
 
         data_adapter = New SqlDataAdapter(cmdText, m_ConnectString)
 
