@@ -194,7 +194,7 @@ Partial Public Class Form6
             name2 = Modify_table(name2)
             insert_record(name2, 0, c, TextBox3.Text, TextBox2.Text, date1, old_number, "دفع", TextBox2.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "")
             insert_record5("daily", 0, c.ToString, TextBox3.Text, TextBox2.Text, date1, "دفع " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", ComboBox3.Text, "", "", "", "", "", "", "", "", "", "")
-            ProgressBar1.Value = 50
+            ProgressBar1.Value = ProgressBar1.Maximum
 
             ' Called only after every insert, so it sees the voucher as rewritten.
             get_newlists(old_number)
