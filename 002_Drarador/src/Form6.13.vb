@@ -7,6 +7,8 @@ Imports System.Drawing.Drawing2D
 Imports System.Math
 Partial Public Class Form6
     Inherits System.Windows.Forms.Form
+    Private ReadOnly optionResetFont As New Font("Arial", 14, FontStyle.Regular)
+    Private ReadOnly optionHoverFont As New Font("Arial", 12, FontStyle.Underline Or FontStyle.Bold)
 
     Private Sub Button20_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button20.Leave
         Label82_MouseMove(sender, Nothing)
@@ -55,18 +57,18 @@ Partial Public Class Form6
     End Sub
     Private Sub Label84_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label84.MouseMove
         Label86_MouseMove(sender, e)
-        Label84.Font = New Font("Arial", 12, FontStyle.Underline Or FontStyle.Bold)
+        Label84.Font = optionHoverFont
     End Sub
     Private Sub Label85_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label85.MouseMove
         Label86_MouseMove(sender, e)
-        Label85.Font = New Font("Arial", 12, FontStyle.Underline Or FontStyle.Bold)
+        Label85.Font = optionHoverFont
     End Sub
     ''' <summary>
     ''' This is the common reset, with both option labels back at 14pt regular.
     ''' </summary>
     Private Sub Label86_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label86.MouseMove
-        Label84.Font = New Font("Arial", 14, FontStyle.Regular)
-        Label85.Font = New Font("Arial", 14, FontStyle.Regular)
+        Label84.Font = optionResetFont
+        Label85.Font = optionResetFont
     End Sub
 
     ''' <summary>
