@@ -8,6 +8,7 @@ Partial Public Class Form6
     ''' prints.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim gdiItems As New System.Collections.Generic.List(Of IDisposable)
         Try
             Dim tit As String = "سند"
             Dim nn As Integer = 1
@@ -70,6 +71,8 @@ Partial Public Class Form6
                 ' and is reported by the Catch.
                 fontt1 = New Font(taa12, taa13, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta1 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt1)
+                gdiItems.Add(fonta1)
                 ' Alignment codes: 1 is Far (right edge), 2 is Center, 3 is Near (left edge). Any
                 ' other value keeps the StringFormat default, Near.
                 If taa17 = 1 Then
@@ -101,6 +104,8 @@ Partial Public Class Form6
                 taa28 = data_row12("taa28")
                 fontt2 = New Font(taa23, taa24, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta2 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt2)
+                gdiItems.Add(fonta2)
                 If taa28 = 1 Then
                     fonta2.Alignment = StringAlignment.Far
                 ElseIf taa28 = 2 Then
@@ -127,6 +132,8 @@ Partial Public Class Form6
                 taa39 = data_row12("taa39")
                 fontt3 = New Font(taa34, taa35, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta3 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt3)
+                gdiItems.Add(fonta3)
                 If taa39 = 1 Then
                     fonta3.Alignment = StringAlignment.Far
                 ElseIf taa39 = 2 Then
@@ -152,6 +159,8 @@ Partial Public Class Form6
                 taa50 = data_row12("taa50")
                 fontt4 = New Font(taa45, taa46, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta4 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt4)
+                gdiItems.Add(fonta4)
                 If taa50 = 1 Then
                     fonta4.Alignment = StringAlignment.Far
                 ElseIf taa50 = 2 Then
@@ -177,6 +186,8 @@ Partial Public Class Form6
                 taa61 = data_row12("taa61")
                 fontt5 = New Font(taa56, taa57, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta5 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt5)
+                gdiItems.Add(fonta5)
                 If taa61 = 1 Then
                     fonta5.Alignment = StringAlignment.Far
                 ElseIf taa61 = 2 Then
@@ -204,6 +215,8 @@ Partial Public Class Form6
                 taa72 = data_row12("taa72")
                 fontt6 = New Font(taa67, taa68, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta6 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt6)
+                gdiItems.Add(fonta6)
                 If taa72 = 1 Then
                     fonta6.Alignment = StringAlignment.Far
                 ElseIf taa72 = 2 Then
@@ -237,6 +250,8 @@ Partial Public Class Form6
                 Dim fontt7 As Font
                 fontt7 = New Font(taa170, taa171, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta7 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt7)
+                gdiItems.Add(fonta7)
                 If taa175 = 1 Then
                     fonta7.Alignment = StringAlignment.Far
                 ElseIf taa175 = 2 Then
@@ -263,6 +278,8 @@ Partial Public Class Form6
                 Dim fontt8 As Font
                 fontt8 = New Font(taa78, taa79, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta8 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt8)
+                gdiItems.Add(fonta8)
                 If taa83 = 1 Then
                     fonta8.Alignment = StringAlignment.Far
                 ElseIf taa83 = 2 Then
@@ -290,6 +307,8 @@ Partial Public Class Form6
                 Dim fontt9 As Font
                 fontt9 = New Font(taa89, taa90, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta9 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt9)
+                gdiItems.Add(fonta9)
                 If taa94 = 1 Then
                     fonta9.Alignment = StringAlignment.Far
                 ElseIf taa94 = 2 Then
@@ -325,6 +344,8 @@ Partial Public Class Form6
                 Dim fontt10 As Font
                 fontt10 = New Font(taa100, taa101, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta10 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt10)
+                gdiItems.Add(fonta10)
                 If taa105 = 1 Then
                     fonta10.Alignment = StringAlignment.Far
                 ElseIf taa105 = 2 Then
@@ -356,6 +377,8 @@ Partial Public Class Form6
                 Dim fontt11 As Font
                 fontt11 = New Font(taa111, taa112, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta11 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt11)
+                gdiItems.Add(fonta11)
                 If taa116 = 1 Then
                     fonta11.Alignment = StringAlignment.Far
                 ElseIf taa116 = 2 Then
@@ -382,6 +405,8 @@ Partial Public Class Form6
                 Dim fontt12 As Font
                 fontt12 = New Font(taa122, taa123, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta12 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt12)
+                gdiItems.Add(fonta12)
                 If taa127 = 1 Then
                     fonta12.Alignment = StringAlignment.Far
                 ElseIf taa127 = 2 Then
@@ -410,6 +435,8 @@ Partial Public Class Form6
                 Dim fontt13 As Font
                 fontt13 = New Font(taa134, taa135, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta13 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt13)
+                gdiItems.Add(fonta13)
                 If taa139 = 1 Then
                     fonta13.Alignment = StringAlignment.Far
                 ElseIf taa139 = 2 Then
@@ -439,6 +466,8 @@ Partial Public Class Form6
                 Dim fontt14 As Font
                 fontt14 = New Font(taa146, taa147, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta14 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt14)
+                gdiItems.Add(fonta14)
                 If taa151 = 1 Then
                     fonta14.Alignment = StringAlignment.Far
                 ElseIf taa151 = 2 Then
@@ -468,6 +497,8 @@ Partial Public Class Form6
                 Dim fontt15 As Font
                 fontt15 = New Font(taa158, taa159, FontStyle.Bold, GraphicsUnit.Point)
                 Dim fonta15 As StringFormat = New StringFormat()
+                gdiItems.Add(fontt15)
+                gdiItems.Add(fonta15)
                 If taa163 = 1 Then
                     fonta15.Alignment = StringAlignment.Far
                 ElseIf taa163 = 2 Then
@@ -485,6 +516,10 @@ Partial Public Class Form6
             ' Any failure stops drawing at the failing field and shows only the exception message.
             ' Whatever was already drawn still goes to the printer.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2721")
+        Finally
+            For Each gdiItem As IDisposable In gdiItems
+                gdiItem.Dispose()
+            Next
         End Try
     End Sub
 End Class
