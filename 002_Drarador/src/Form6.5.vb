@@ -42,7 +42,7 @@ Partial Public Class Form6
             For Each field_info In m_FieldInfos
                 field_list = field_list & "," & field_info.DbName
                 If field_info.DbName <> field_info.DisplayName Then _
-                    field_list = field_list & "as [" & field_info.DisplayName & "]"
+                    field_list = field_list & " as [" & field_info.DisplayName & "]"
             Next field_info
             ' Substring(1) drops the leading comma, so ",bname,bon20" becomes "select
             ' bname,bon20". An empty m_FieldInfos makes Substring throw, which lands in the Catch.
@@ -57,6 +57,7 @@ Partial Public Class Form6
 
             Dim db_connection As New SqlConnection(m_ConnectString)
             db_connection.Open()
+            db_connection.Close()
 
 
             data_adapter = New SqlDataAdapter(sql, m_ConnectString)
@@ -301,7 +302,7 @@ Partial Public Class Form6
             For Each field_info In m_FieldInfos
                 field_list = field_list & "," & field_info.DbName
                 If field_info.DbName <> field_info.DisplayName Then _
-                    field_list = field_list & "as [" & field_info.DisplayName & "]"
+                    field_list = field_list & " as [" & field_info.DisplayName & "]"
             Next field_info
             field_list = "select " & field_list.Substring(1)
 
@@ -314,6 +315,7 @@ Partial Public Class Form6
 
             Dim db_connection As New SqlConnection(m_ConnectString)
             db_connection.Open()
+            db_connection.Close()
 
 
             data_adapter = New SqlDataAdapter(sql, m_ConnectString)
