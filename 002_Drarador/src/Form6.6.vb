@@ -60,6 +60,7 @@ Partial Public Class Form6
 
             Dim cn As New SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Dispose()
 
             data_adapter = New SqlDataAdapter(Strsql_, m_ConnectString)
             data_set = New DataSet
@@ -152,7 +153,8 @@ Partial Public Class Form6
                 DataGrid1.DataSource = data_table.Clone()
 
 
-                Label17.Enabled = False
+                Label37.Enabled = False
+                ToolStripMenuItem05.Enabled = False
                 Label24.Enabled = False
                 Label25.Enabled = False
                 Label20.Enabled = False
@@ -359,6 +361,7 @@ Partial Public Class Form6
 
             Dim cn As New SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Dispose()
 
             data_adapter = New SqlDataAdapter(Strsql_, m_ConnectString)
             data_set = New DataSet
@@ -620,6 +623,7 @@ Partial Public Class Form6
 
             Dim cn As New SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Dispose()
 
             data_adapter = New SqlDataAdapter(Strsql_, m_ConnectString)
             data_set = New DataSet
