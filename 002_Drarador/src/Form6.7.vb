@@ -189,6 +189,7 @@ Partial Public Class Form6
             ' Clearing xx here makes this lookup run only once until the row changes again.
             If xx = 1 And DataGrid1.Item(row, 1).ToString <> "" Then
                 xx = 0
+                yy = row
                 Dim works As String
 
                 Dim CMySQLq As DataSet = New DataSet
@@ -482,6 +483,7 @@ Partial Public Class Form6
                     Label17.Text = Math.Abs(balance)
                 End If
             Else
+                balance = 0
                 TextBox2.Focus()
             End If
             ' Adjusted side = Label18 + Label9 - (Label17 + Label10). For example, 500 + 0 - (0 +
