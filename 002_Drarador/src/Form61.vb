@@ -376,10 +376,11 @@ Public Class Form61
 
     End Sub
     ''' <summary>
-    ''' Every tick runs the full shutdown. The End at the close of it stops the process, so normally
-    ''' only one tick runs.
+    ''' The first tick stops the timer and runs the full shutdown, so a message box shown on the way
+    ''' does not let another tick start it again. The End at the close of it stops the process.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        Timer1.Enabled = False
         Process1_Exited(sender, e)
     End Sub
 
@@ -437,9 +438,11 @@ Public Class Form61
                 End While
                 adp.Close()
             End Using
-            ' Years are checked newest first. A version string that matches no listed year leaves
+            ' Years are checked newest first, in the product name before " - " only, so a later
+            ' build-date year does not match. A version string that matches no listed year leaves
             ' server_kind at its previous value.
             If connect.Trim.Contains("Express") Or connect.Trim.Contains("EXPRESS") Then
+                connect = connect.Split(New String() {" - "}, StringSplitOptions.None)(0)
                 If connect.Trim.Contains("2014") Then
                     server_kind = "SQL Express 2014"
                 ElseIf connect.Trim.Contains("2012") Then
@@ -455,6 +458,7 @@ Public Class Form61
 
 
             Else
+                connect = connect.Split(New String() {" - "}, StringSplitOptions.None)(0)
                 If connect.Trim.Contains("2014") Then
                     server_kind = "SQL Server 2014"
                 ElseIf connect.Trim.Contains("2012") Then
@@ -487,6 +491,7 @@ Public Class Form61
             oCmd_CSLSD = New SqlCommand
             oCmd_CSLSD.Connection = New SqlConnection(CSLSD)
             oCmd_CSLSD.CommandTimeout = 2
+            Dim lsd_conn As SqlConnection = oCmd_CSLSD.Connection
 
             ' Any failure on the first server, including a failed open, falls through to the same
             ' work against the second host below.
@@ -529,6 +534,7 @@ Public Class Form61
                     oCmd_CSLSSSD.Connection = New SqlConnection(CSSSD)
                     oCmd_CSLSSSD.CommandTimeout = 1
                     oCmd_CSLSSSD.Connection.Open()
+                    oCmd_CSLSSSD.Connection.Close()
                     If acc_code = "A90000" Then
 
                         insert_record251("libraa31", 1, acc_code, data_base_name.Trim, comp_name, user_name, miladi_date, Format(Now, "hh:mm tt"), ver_pp, tarkhname, win_ver_01, Drarador_PC_Name, Hijri_date, server_kind, contact_kind, Format(Now, "HH:mm"), TxxTT, disk_f, bas42, kyky, OutOfvalue, s_countr, "OUT", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
@@ -555,7 +561,7 @@ Public Class Form61
             Finally
                 ' Only the first server's connection is closed here. The fallback helpers close
                 ' their own connections.
-                oCmd_CSLSD.Connection.Close()
+                lsd_conn.Close()
             End Try
 
         Catch ex As Exception
@@ -619,7 +625,7 @@ Public Class Form61
             sdr.CommandText = "insert into" & " " & table_name & " " & "values ( " & String.Join(",", names) & " )"
             sdr.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         Finally
             oCmd_CSLSD.Connection.Close()
         End Try
