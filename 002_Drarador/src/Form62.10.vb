@@ -8,15 +8,15 @@ Partial Public Class Form62
 
     Public Sub update_acount9(old As String, neu As String, t1 As String, t2 As String, t3 As String, t4 As String)
         Try
-            ' Selects rows whose strmov12 already equals neu and whose strmov7 is neither t3 nor
+            ' Selects rows whose strmov12 equals old and whose strmov7 is neither t3 nor
             ' t4. Rows with a NULL strmov7 fail both <> tests and are never selected. Each
             ' selected row then gets strmov12 = neu and strmov7 = t2.
-            strSQL4 = "select * from strmov where strmov12 = @neu and strmov7 <> @t3 and strmov7 <> @t4 "
+            strSQL4 = "select * from strmov where strmov12 = @old and strmov7 <> @t3 and strmov7 <> @t4 "
 
             data_adapter4 = New SqlClient.SqlDataAdapter(strSQL4, CSUD)
             ' If(x, "") turns a Nothing argument into an empty string, so the filter compares
             ' against '' rather than NULL.
-            data_adapter4.SelectCommand.Parameters.AddWithValue("@neu", If(neu, ""))
+            data_adapter4.SelectCommand.Parameters.AddWithValue("@old", If(old, ""))
             data_adapter4.SelectCommand.Parameters.AddWithValue("@t3", If(t3, ""))
             data_adapter4.SelectCommand.Parameters.AddWithValue("@t4", If(t4, ""))
             data_set4 = New DataSet()
