@@ -79,12 +79,13 @@ Partial Public Class Form62
                     ' SafeFileName "stock.xls" (9 chars) gives Substring(0, 17 - 9 - 1), which is
                     ' "C:\data".
                     naem62_3 = pthfile.Substring(0, pthfile.Length - r - 1)
+                Else
+                    Exit Sub
                 End If
             Catch ex As Exception
 
             End Try
 
-            ' pthfile keeps its earlier value when the dialog is cancelled.
             conStr = "Provider=Microsoft.ACE.OLEDB.12.0;data source= '" & pthfile & "';Extended Properties=Excel 12.0;"
             Dim ds As New DataSet
             ' The ACE provider takes column names from the first row, which is why rows are read
@@ -135,7 +136,9 @@ Partial Public Class Form62
             Next
         Catch iq As Exception
             MsgBox(iq.Message(), MsgBoxStyle.Exclamation, "DorroRio - A5083")
+        Finally
             Me.Cursor = Cursors.Default
+            ProgressBar1.Visible = False
         End Try
     End Sub
     Sub update_record17(table_name As String, t1 As String, t2 As String, t3 As String, t4 As String)
