@@ -191,17 +191,17 @@ Start:
                     name_node1 = name_node.Nodes.Add(combqb1)
                     name_node1.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node1.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node1.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node1.ImageIndex = 2
                     End If
                     name_node1.ForeColor = Color.ForestGreen
                 ElseIf d = 3 Then
@@ -218,17 +218,17 @@ Start:
                     name_node2 = name_node1.Nodes.Add(combqb1)
                     name_node2.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node2.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node2.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node2.ImageIndex = 2
                     End If
                     name_node2.ForeColor = Color.Indigo
                 ElseIf d = 4 Then
@@ -246,17 +246,17 @@ Start:
                     name_node3.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node3.ForeColor = Color.Firebrick
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node3.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node3.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node3.ImageIndex = 2
                     End If
                 ElseIf d = 5 Then
                     If ttranim1 = "rr" Then
@@ -273,17 +273,17 @@ Start:
                     name_node4.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node4.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node4.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node4.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node4.ImageIndex = 2
                     End If
                 ElseIf d = 6 Then
                     If ttranim1 = "rr" Then
@@ -300,17 +300,17 @@ Start:
                     name_node5.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node5.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node5.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node5.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node5.ImageIndex = 2
                     End If
                 ElseIf d = 7 Then
                     If ttranim1 = "rr" Then
@@ -327,17 +327,17 @@ Start:
                     name_node6.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node6.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node6.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node6.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node6.ImageIndex = 2
                     End If
                 ElseIf d = 8 Then
                     If ttranim1 = "rr" Then
@@ -354,17 +354,17 @@ Start:
                     name_node7.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node7.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node7.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node7.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node7.ImageIndex = 2
                     End If
                 ElseIf d = 9 Then
                     If ttranim1 = "rr" Then
@@ -381,17 +381,17 @@ Start:
                     name_node8.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node8.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node8.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node8.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node8.ImageIndex = 2
                     End If
                 ElseIf d = 10 Then
                     If ttranim1 = "rr" Then
@@ -408,17 +408,17 @@ Start:
                     name_node9.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node9.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node9.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node9.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node9.ImageIndex = 2
                     End If
                 ElseIf d = 11 Then
                     If ttranim1 = "rr" Then
@@ -435,17 +435,17 @@ Start:
                     name_node10.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node10.ForeColor = Color.Indigo
                     If ch = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node10.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node10.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node10.ImageIndex = 2
                     End If
                 End If
             Next
@@ -586,10 +586,10 @@ Start:
             cr7 = -1
             ' The string "0" is converted to the integer 0 for the loop start.
             For i2 = "0" To 1000
-                ' The scan stops at the first exception. That can be a row index past the end of
-                ' the grid, or a first cell whose value is Nothing. cr7 keeps the last index found
-                ' before that point.
-                If CType(DataGridView7.Rows(i2).Cells(0).Value, String).Trim <> "" Then
+                ' The scan stops at the first exception, such as a row index past the end of
+                ' the grid. A first cell whose value is Nothing counts as blank. cr7 keeps the
+                ' last index found before that point.
+                If Convert.ToString(DataGridView7.Rows(i2).Cells(0).Value).Trim <> "" Then
                     cr7 = i2
                 End If
             Next
