@@ -117,6 +117,8 @@ Partial Public Class Form62
 
         Try
             Dim table_name As String = mat_t_name
+            Dim done_mat8 As New System.Collections.Generic.List(Of String)
+            Dim done_unite As New System.Collections.Generic.List(Of String)
 
             strSQL9 = "select * from " + table_name + " where material = @old_value "
             data_adapter9 = New SqlClient.SqlDataAdapter(strSQL9, CSUD)
@@ -127,10 +129,9 @@ Partial Public Class Form62
             data_adapter9.Fill(data_set9)
             kk9 = data_set9.Tables(0).Rows.Count - 1
 
-            ' Each pass selects again after the previous pass has written. If a new value equals
-            ' an old value of a later pass, rows already changed are picked up again; for example,
-            ' with new_num1 = old_num2, rows moved in the first mat8 pass are moved once more to
-            ' new_num2.
+            ' Each pass selects again after the previous pass has written. Rows already changed in
+            ' an earlier mat8 or unite pass are skipped by later passes on the same column, so
+            ' each row keeps the value of its first matching pass.
             For i As Integer = 0 To kk9
                 data_row9 = data_set9.Tables(0).Rows(i)
 
@@ -154,6 +155,7 @@ Partial Public Class Form62
 
                 ser = data_row9.Item("serial")
                 update_record6(table_name, "mat8", new_num1, "serial", ser)
+                done_mat8.Add(data_row9.Item("serial").ToString)
                 Sppr(i, kk9)
                 Me.ProgressBar1.Value = ppr
             Next
@@ -170,6 +172,7 @@ Partial Public Class Form62
 
                 ser = data_row9.Item("serial")
                 update_record6(table_name, "unite", new_unt1, "serial", ser)
+                done_unite.Add(data_row9.Item("serial").ToString)
                 Sppr(i, kk9)
                 Me.ProgressBar1.Value = ppr
             Next
@@ -185,7 +188,10 @@ Partial Public Class Form62
                 data_row9 = data_set9.Tables(0).Rows(i)
 
                 ser = data_row9.Item("serial")
-                update_record6(table_name, "mat8", new_num2, "serial", ser)
+                If Not done_mat8.Contains(data_row9.Item("serial").ToString) Then
+                    update_record6(table_name, "mat8", new_num2, "serial", ser)
+                    done_mat8.Add(data_row9.Item("serial").ToString)
+                End If
                 Sppr(i, kk9)
                 Me.ProgressBar1.Value = ppr
             Next
@@ -201,7 +207,10 @@ Partial Public Class Form62
                 data_row9 = data_set9.Tables(0).Rows(i)
 
                 ser = data_row9.Item("serial")
-                update_record6(table_name, "unite", new_unt2, "serial", ser)
+                If Not done_unite.Contains(data_row9.Item("serial").ToString) Then
+                    update_record6(table_name, "unite", new_unt2, "serial", ser)
+                    done_unite.Add(data_row9.Item("serial").ToString)
+                End If
                 Sppr(i, kk9)
                 Me.ProgressBar1.Value = ppr
             Next
@@ -217,7 +226,9 @@ Partial Public Class Form62
                 data_row9 = data_set9.Tables(0).Rows(i)
 
                 ser = data_row9.Item("serial")
-                update_record6(table_name, "mat8", new_num3, "serial", ser)
+                If Not done_mat8.Contains(data_row9.Item("serial").ToString) Then
+                    update_record6(table_name, "mat8", new_num3, "serial", ser)
+                End If
                 Sppr(i, kk9)
                 Me.ProgressBar1.Value = ppr
             Next
@@ -233,7 +244,9 @@ Partial Public Class Form62
                 data_row9 = data_set9.Tables(0).Rows(i)
 
                 ser = data_row9.Item("serial")
-                update_record6(table_name, "unite", new_unt3, "serial", ser)
+                If Not done_unite.Contains(data_row9.Item("serial").ToString) Then
+                    update_record6(table_name, "unite", new_unt3, "serial", ser)
+                End If
                 Sppr(i, kk9)
                 Me.ProgressBar1.Value = ppr
             Next
