@@ -177,6 +177,7 @@ Public Class Form64
     End Sub
 
     Private Sub Label13_Click(sender As Object, e As EventArgs) Handles Label13.Click
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Name3 = ListBox1.SelectedItem
 
         ' The new row's tot4 is one more than the last row in tot4 order, or 100 when tot_sho is
@@ -228,6 +229,7 @@ Public Class Form64
     ''' Double-clicking an account does the same as the Add label.
     ''' </summary>
     Private Sub ListBox1_DoubleClick(sender As Object, e As EventArgs) Handles ListBox1.DoubleClick
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Name3 = ListBox1.SelectedItem
 
         query3 = "select * from tot_sho order by tot4"
