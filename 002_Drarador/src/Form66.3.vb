@@ -102,7 +102,7 @@ Partial Public Class Form66
             If Not (serch_name1 = "1" Or serch_name1 = "2" Or serch_name1 = "3") Then
                 SaveSetting("Drarador", "ranom", "flat55", 1)
 
-                serch1 = "1"
+                serch_name1 = "1"
             End If
             If serch_name1 = "1" Then
                 RadioButton6.Checked = True
@@ -415,6 +415,7 @@ Partial Public Class Form66
             oConn.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1364")
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
