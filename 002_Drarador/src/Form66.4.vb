@@ -152,6 +152,7 @@ Partial Public Class Form66
                             combo4.Value = data_row1.Item("unite2")
                             DataGridView1.Item(1, uu).Value = data_row1.Item("mname")
                             DataGridView1.Item(2, uu).Value = data_row1.Item("trem1")
+                            If DataGridView1.Item(5, uu).Value = "" Then DataGridView1.Item(5, uu).Value = stor11
                         Else
                             combo5 = CType(DataGridView1.Rows(uu).Cells("Column4"), DataGridViewComboBoxCell)
                             ' A match on trem11 selects unite3, its paired unit.
@@ -443,7 +444,7 @@ Partial Public Class Form66
                         data_adapter1.Fill(data_set1)
                         rowindex1 = data_set1.Tables(0).Rows.Count - 1
                         Try
-                            wd3 = DataGridView1.Item(7, uu).Value.ToString
+                            wd3 = DataGridView1.Item(4, uu).Value.ToString
                         Catch ex As Exception
                             wd3 = ""
                         End Try
@@ -484,6 +485,9 @@ Partial Public Class Form66
                                     DataGridView1.Item(0, uu).Value = data_row1.Item("mnumber")
                                 End If
                                 combo_cat.Value = data_row1.Item("unite3")
+                            Else
+                                ' A unit of another product is reset to unite1.
+                                combo_cat.Value = data_row1.Item("unite1")
                             End If
                             If DataGridView1.Item(5, uu).Value = "" Then DataGridView1.Item(5, uu).Value = stor11
                         Else
