@@ -136,32 +136,35 @@ Partial Public Class Form66
 		End Try
 	End Sub
 
-	Private Sub get_number(table_name As String)
+	Private Function get_number(table_name As String) As Boolean
 		Try
 			Dim kk1 As Integer, data_1 As DataSet = New DataSet, query1 As String
 			' The next number is the highest strmov1 plus one, e.g. 41 gives 42. An empty table
-			' starts at 1. On an error, new_number keeps its previous value.
+			' starts at 1. On an error, new_number keeps its previous value and False is returned.
 			query1 = "select top 1 * from " & table_name & " order by strmov1 DESC"
 			Dim data_adapter11 As SqlDataAdapter = New SqlClient.SqlDataAdapter(query1, CSUD)
 			data_1 = New DataSet
 			data_adapter11.Fill(data_1)
 			kk1 = data_1.Tables(0).Rows.Count - 1
 			If kk1 < 0 Then
-				new_number = 1 : Exit Sub
+				new_number = 1 : Return True
 			End If
 
 			data_row = data_1.Tables(0).Rows(kk1)
 			new_number = data_row.Item("strmov1") + 1
+			Return True
 		Catch ex As Exception
 			MsgBox(ex.Message, 48, "DorroRio - R1120")
+			Return False
 		End Try
-	End Sub
+	End Function
 
 	Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
 		Try
 			DataGridView1.Enabled = True
 
-			get_number("strmov") : now_number_bill66 = new_number
+			If Not get_number("strmov") Then Return
+			now_number_bill66 = new_number
 			now_orderz = "1000000"
 			ToolStripTextBox1.Text = now_number_bill66 : now_invo = now_number_bill66
 
@@ -185,9 +188,9 @@ Partial Public Class Form66
 			data_set1 = New DataSet
 			data_adapter2.Fill(data_set1)
 			kk1 = data_set1.Tables(0).Rows.Count - 1
-			' With no mchek = 3 items this returns before now_orderz is reset and n_n is set to
-			' "r", so the form does not enter add mode.
+			' With no mchek = 3 items the combo stays empty, but the form still enters add mode.
 			If kk1 < 0 Then
+				Me.now_orderz = 0 : Me.n_n = "r" : ToolStripButton4.Enabled = False
 				Return
 			End If
 			' The blank first entry lets the combo show no item.
