@@ -163,7 +163,7 @@ Partial Public Class Form67
 
                         ' On this path the selling price is taken as it is and tax is not split
                         ' out of it.
-                        DataGridView1.Rows(0).Cells("Column7").Value = data_row3.Item("pro6")
+                        DataGridView1.Rows(0).Cells("Column7").Value = d_price
                         DataGridView1.Rows(0).Cells("Column16").Value = Pvat
 
                         ' bas161 picks the discount mode. Mode 1 is a percentage of d_price, mode
@@ -475,10 +475,8 @@ Partial Public Class Form67
                             End If
                         End If
 
-                        ' On this path Column9 and Column10 take d_price directly, and Column8 is
-                        ' not subtracted from them.
-                        DataGridView1.Rows(cr11 + 1).Cells("Column9").Value = d_price
-                        DataGridView1.Rows(cr11 + 1).Cells("Column10").Value = CDbl(d_price)
+                        DataGridView1.Rows(cr11 + 1).Cells("Column9").Value = Val(DataGridView1.Rows(cr11 + 1).Cells("Column7").Value) - Val(DataGridView1.Rows(cr11 + 1).Cells("Column8").Value)
+                        DataGridView1.Rows(cr11 + 1).Cells("Column10").Value = Val(DataGridView1.Rows(cr11 + 1).Cells("Column9").Value) * Val(DataGridView1.Rows(cr11 + 1).Cells("Column3").Value)
 
 
                         DataGridView1.Rows(cr11 + 1).Cells("Column17").Value = ""
