@@ -124,7 +124,7 @@ Partial Public Class Form67
                 de = de + Val(DataGridView1.Rows(H).Cells("Column8").Value) * Val(DataGridView1.Rows(H).Cells("Column3").Value)
 
                 ' A blank Column26 is stored as 0, so Column27 and sub_tin stay numeric.
-                If DataGridView1.Rows(H).Cells("Column26").Value.ToString() = Nothing Or DataGridView1.Rows(H).Cells("Column26").Value.ToString().Trim() = "" Then
+                If Convert.ToString(DataGridView1.Rows(H).Cells("Column26").Value) = Nothing Or Convert.ToString(DataGridView1.Rows(H).Cells("Column26").Value).Trim() = "" Then
                     DataGridView1.Rows(H).Cells("Column26").Value = 0
                 End If
 
