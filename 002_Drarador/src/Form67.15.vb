@@ -535,6 +535,17 @@ aq111:
                     DataGridView1.Rows(cr11 + 1).Cells("Column26").Value = cost 'سعر الشراء
                     DataGridView1.Rows(cr11 + 1).Cells("Column25").Value = d_price 'سعر البيع
                     DataGridView1.Rows(cr11 + 1).Cells("Column23").Value = Val(data_row3("trem62")) 'vat
+                    'VAT
+                    datese_vat = Format(DateTimePicker1.Value, "yyyy/MM/dd")
+                    If datese_vat <= bas719 Then
+                        Pvat = Val(data_row3("trem61"))
+                    ElseIf datese_vat <= bas722 Then
+                        Pvat = Val(data_row3("trem68"))
+                    ElseIf datese_vat <= bas725 Then
+                        Pvat = Val(data_row3("trem69"))
+                    ElseIf datese_vat <> bas728 Or datese_vat = bas728 Then
+                        Pvat = Val(data_row3("trem70"))
+                    End If
                     If bas191 = "2" Or bas653 = "" Or bas653 = "0" Then
                         DataGridView1.Rows(cr11 + 1).Cells("Column7").Value = d_price 'سعر المفرد شامل التخفيض
                         DataGridView1.Rows(cr11 + 1).Cells("Column16").Value = Pvat 'vat
@@ -544,8 +555,8 @@ aq111:
                         ElseIf bas161 = 0 Then
                             If DataGridView1.Rows(cr11 + 1).Cells("Column8").Value = 0 Then DataGridView1.Rows(cr11 + 1).Cells("Column8").Value = data_row3("discount")
                         End If
-                        DataGridView1.Rows(cr11 + 1).Cells("Column9").Value = d_price 'سعر المفرد بعد التخفيض
-                        DataGridView1.Rows(cr11 + 1).Cells("Column10").Value = CDbl(d_price) 'سعر اجمالي البيع
+                        DataGridView1.Rows(cr11 + 1).Cells("Column9").Value = Val(DataGridView1.Rows(cr11 + 1).Cells("Column7").Value) - Val(DataGridView1.Rows(cr11 + 1).Cells("Column8").Value) 'سعر المفرد بعد التخفيض
+                        DataGridView1.Rows(cr11 + 1).Cells("Column10").Value = Val(DataGridView1.Rows(cr11 + 1).Cells("Column9").Value) * Val(DataGridView1.Rows(cr11 + 1).Cells("Column3").Value) 'سعر اجمالي البيع
                         DataGridView1.Rows(cr11 + 1).Cells("Column17").Value = "" 'تكلفة بدون ضرايب
                     ElseIf bas191 = "1" Then 'vat بيع شامل
                         If data_row3("discount") = "0" Then
