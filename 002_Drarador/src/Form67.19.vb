@@ -451,9 +451,13 @@ Partial Public Class Form67
                     Pst = j
                 End If
                 ' Estimates the printed width of the item name at 1.8 mm per character of ppu1,
-                ' stored as an Integer. A 25-character name gives ss = 45. The estimate uses ppu1
-                ' even when close_lan is "2" and bill12 is printed instead.
-                ss = data_row21.Item("ppu1").ToString.Length * 1.8
+                ' stored as an Integer. A 25-character name gives ss = 45. The estimate uses bill12
+                ' when close_lan is "2", because bill12 is printed then.
+                If close_lan = "2" Then
+                    ss = data_row21.Item("bill12").ToString.Length * 1.8
+                Else
+                    ss = data_row21.Item("ppu1").ToString.Length * 1.8
+                End If
                 ' A name wraps only when the estimate is at least 4 mm wider than the name column
                 ' bas206. f is then the number of lines, and r is the extra height beyond one row.
                 ' With bas206 = 30, Px = 5 and a 40-character name: ss = 72, f = Ceiling(2.4) = 3
@@ -584,6 +588,20 @@ Partial Public Class Form67
                 If bas196 = "1" Then
                     S = data_row21.Item("bill2")
                     cc = bas209
+                    If bas204 = "1" Then
+                        G.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(Pst, y, cc, Px + r))
+                    End If
+                    If bas234 = "1" Then
+                        G.DrawString(S, font9B, Brushes.Black, New RectangleF(Pst, y + 1, cc, Px + r), sf19)
+                    Else
+                        G.DrawString(S, font9NU, Brushes.Black, New RectangleF(Pst, y + 1, cc, Px + r), sf19)
+                    End If
+
+                    Pst = Pst + cc
+                End If
+                If bas194 = "1" Then
+                    S = data_row21.Item("sum2")
+                    cc = bas207
                     If bas204 = "1" Then
                         G.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(Pst, y, cc, Px + r))
                     End If
@@ -944,8 +962,10 @@ Partial Public Class Form67
                 Else
                     G.DrawString(bas222, fnt2, Brushes.Black, New RectangleF(0.5, y, 70, Dig), sf11)
                 End If
-                ' The advance after each note uses only the 85- and 45-character thresholds.
-                If bas222.Length > 85 Then
+                ' The advance after each note matches its box height.
+                If bas222.Length > 180 Then
+                    y = y + 56
+                ElseIf bas222.Length > 85 Then
                     y = y + 28
                 Else
                     If bas222.Length > 45 Then
@@ -983,7 +1003,9 @@ Partial Public Class Form67
                 Else
                     G.DrawString(bas223, fnt2, Brushes.Black, New RectangleF(0.5, y, 70, Dig), sf11)
                 End If
-                If bas223.Length > 85 Then
+                If bas223.Length > 180 Then
+                    y = y + 56
+                ElseIf bas223.Length > 85 Then
                     y = y + 28
                 Else
                     If bas223.Length > 45 Then
@@ -1022,7 +1044,9 @@ Partial Public Class Form67
                 Else
                     G.DrawString(bas224, fnt2, Brushes.Black, New RectangleF(0.5, y, 70, Dig), sf11)
                 End If
-                If bas224.Length > 85 Then
+                If bas224.Length > 180 Then
+                    y = y + 56
+                ElseIf bas224.Length > 85 Then
                     y = y + 28
                 Else
                     If bas224.Length > 45 Then
@@ -1060,7 +1084,9 @@ Partial Public Class Form67
                 Else
                     G.DrawString(bas225, fnt2, Brushes.Black, New RectangleF(0.5, y, 70, Dig), sf11)
                 End If
-                If bas225.Length > 85 Then
+                If bas225.Length > 180 Then
+                    y = y + 56
+                ElseIf bas225.Length > 85 Then
                     y = y + 28
                     Return
                 Else
