@@ -177,14 +177,16 @@ Partial Public Class Form4
             ' fall back to wph.jpg under pp1.
             i_photo = data_set4.Tables(0).Rows.Count - 1
 
+            Dim oldImage As Image = Me.PictureBox1.Image
             If i_photo = 0 Then
                 Dim rawData As Byte()
                 rawData = DirectCast(data_set4.Tables(0).Rows(i_photo).Item("photo"), Byte())
                 Dim inStream As New System.IO.MemoryStream(rawData)
                 Me.PictureBox1.Image = Image.FromStream(inStream)
             Else
-                Me.PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
+                Me.PictureBox1.Image = Image.FromStream(New System.IO.MemoryStream(File.ReadAllBytes(pp1 & "wph.jpg")))
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Dim ms1 As IO.MemoryStream = New IO.MemoryStream()
             ' The image is saved back in its own RawFormat, so a stored JPEG stays JPEG.
@@ -205,8 +207,11 @@ Partial Public Class Form4
 
             connection.Open()
 
-            insertCmd.ExecuteNonQuery()
-            connection.Close()
+            Try
+                insertCmd.ExecuteNonQuery()
+            Finally
+                connection.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2871")
