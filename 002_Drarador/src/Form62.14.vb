@@ -268,7 +268,7 @@ Partial Public Class Form62
                     TextBox6.Text = Val(data_row11("pro6"))
                     TextBox44.Text = Val(data_row11("discount"))
 
-                    Label184.Text = Label54.Text
+                    Label184.Text = data_row11("unite1")
                     Label181.Text = ComboBox3.Text
                     Label178.Text = ComboBox4.Text
 
@@ -315,7 +315,7 @@ Partial Public Class Form62
                     Else
 
                         Label185.Text = Val(TextBox6.Text.Trim)
-                        Label182.Text = Val(TextBox61.Text.Trim)
+                        Label182.Text = Val(TextBox23.Text.Trim)
                         Label177.Text = Val(TextBox60.Text.Trim)
 
                     End If
@@ -383,7 +383,7 @@ Partial Public Class Form62
                     mat_stok(name2)
 
                     ' For mchek 6 the drarador43 rows are written by index into 51 blank rows (0 to
-                    ' 50) added first.
+                    ' 50) added first, with a row added for each one past the 51st.
                     If ch = 6 Then
                         GroupBox7.Enabled = True
                         DataGridView4.Rows.Clear()
@@ -398,6 +398,7 @@ Partial Public Class Form62
                         kk13 = data_set13.Tables(0).Rows.Count - 1
                         For i As Integer = 0 To kk13
                             data_row13 = data_set13.Tables(0).Rows(i)
+                            If i > 50 Then DataGridView4.Rows.Add()
                             DataGridView4.Item(0, i).Value = data_row13("taa04")
                             DataGridView4.Item(1, i).Value = data_row13("taa05")
                             DataGridView4.Item(2, i).Value = data_row13("taa06")
