@@ -52,7 +52,7 @@ Partial Public Class Form62
             Me.PictureBox4.Invalidate()
             Application.DoEvents()
             If Label157.Text.Trim <> "" Then
-                PictureBox4.BackgroundImage = Module2.Code128(Label157.Text.Trim, "A", Label117.Text, Label184.Text, Label185.Text, CInt(Me.NumericUpDown6.Value), bb1)
+                PictureBox4.BackgroundImage = Module2.Code128(Label157.Text.Trim, "A", Label117.Text, Label184.Text, Label185.Text, CInt(CDbl(Me.NumericUpDown6.Value) * 2.5), bb1)
             End If
 
             Me.PictureBox1.BackgroundImage = Nothing
@@ -536,7 +536,7 @@ Partial Public Class Form62
 
     Private Sub ListBox4_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles ListBox4.KeyPress
         If e.KeyChar = Chr(Keys.Escape) Then
-            ListBox2.Visible = False
+            ListBox4.Visible = False
             Me.TextBox41.Text = ""
             Me.TextBox41.Select()
             Me.TextBox41.Focus()
