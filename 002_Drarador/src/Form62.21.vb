@@ -72,6 +72,7 @@ Partial Public Class Form62
             If kk22 >= 0 Then
                 data_row22 = data_set22.Tables(0).Rows(kk22)
                 MsgBox(" هذا الرمز مستخدم في المادة " & data_row22.Item("mname"), MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                mkrrr62 = 1
                 Return
             End If
             '''''' فحص الباركود الثاني 
@@ -84,6 +85,7 @@ Partial Public Class Form62
             If kk22 >= 0 Then
                 data_row22 = data_set22.Tables(0).Rows(kk22)
                 MsgBox(" هذا الرمز مستخدم باركود وحدة ثانية في المادة " & data_row22.Item("mname"), MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                mkrrr62 = 1
                 Return
             End If
             '''''' فحص الباركود الثالث 
@@ -96,6 +98,7 @@ Partial Public Class Form62
             If kk22 >= 0 Then
                 data_row22 = data_set22.Tables(0).Rows(kk22)
                 MsgBox(" هذا الرمز مستخدم باركود وحدة ثالثة في المادة " & data_row22.Item("mname"), MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                mkrrr62 = 1
                 Return
             End If
             '''''' فحص الباركود الفرعي
@@ -107,29 +110,29 @@ Partial Public Class Form62
             kk22 = data_set22.Tables(0).Rows.Count - 1
             If kk22 >= 0 Then
                 data_row22 = data_set22.Tables(0).Rows(kk22)
-                ' A sub-barcode that already belongs to the item in Label118 is not a conflict.
-                ' Only one on another item stops the check.
-                If data_row22.Item("taa07") <> Label118.Text Then
+                ' A sub-barcode that already belongs to the item whose code is in TextBox19 is not
+                ' a conflict. Only one on another item stops the check.
+                If data_row22.Item("taa02") <> TextBox19.Text.Trim Then
                     MsgBox(" هذا الرمز مستخدم باركود فرعي في المادة " & data_row22.Item("taa07"), MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                    mkrrr62 = 1
                     Return
                 End If
-            Else
-                cr11 = DataGridView5.Rows.Count - 1
-                For rr22 As Integer = 0 To cr11 Step 1
-                    i_n1 = DataGridView5.Item(0, rr22).Value
-                    ' Empty cells read as Nothing, which VB treats as equal to "", so blank rows
-                    ' never match.
-                    If i_n1 = t1 And i_n1 <> "" Then
-                        MsgBox(" هذا الرمز مدرج مسبقا في المادة ", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
-                        DataGridView5.Rows(rr22).Selected = True
-                        DataGridView5.FirstDisplayedScrollingRowIndex = rr22
-                        ' This flag is read and reset by ButtonX2_Click. It is set only here, when
-                        ' the code is already in the grid.
-                        mkrrr62 = 1
-                        Exit For
-                    End If
-                Next
             End If
+            cr11 = DataGridView5.Rows.Count - 1
+            For rr22 As Integer = 0 To cr11 Step 1
+                i_n1 = DataGridView5.Item(0, rr22).Value
+                ' Empty cells read as Nothing, which VB treats as equal to "", so blank rows
+                ' never match.
+                If i_n1 = t1 And i_n1 <> "" Then
+                    MsgBox(" هذا الرمز مدرج مسبقا في المادة ", MsgBoxStyle.MsgBoxRight Or MsgBoxStyle.Information, "تنبيه")
+                    DataGridView5.Rows(rr22).Selected = True
+                    DataGridView5.FirstDisplayedScrollingRowIndex = rr22
+                    ' This flag is read and reset by ButtonX2_Click. It is set when the code is
+                    ' already in the grid or used by another item.
+                    mkrrr62 = 1
+                    Exit For
+                End If
+            Next
         Catch ex As Exception
             ' On a query error only a message shows, and mkrrr62 stays 0.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4610")
@@ -251,11 +254,11 @@ Partial Public Class Form62
             ' Blank rows are removed only if at least one row holds a code. A grid of blanks is
             ' left as it is.
             If cr11 > -1 Then
-                For rr = 0 To list88.Items.Count - 1 Step 1
+                For rr = list88.Items.Count - 1 To 0 Step -1
                     aa3 = CInt(list88.Items(rr).ToString)
                     ' Each RemoveAt raises RowsRemoved, which lowers row_bar_d5 for a row at or
-                    ' above it and renumbers the grid.
-                    DataGridView5.Rows.RemoveAt(aa3)
+                    ' above it and renumbers the grid. The placeholder row cannot be removed.
+                    If Not DataGridView5.Rows(aa3).IsNewRow Then DataGridView5.Rows.RemoveAt(aa3)
                 Next
             End If
         Catch ex As Exception
@@ -265,9 +268,8 @@ Partial Public Class Form62
     Dim color2 As String = "16777215"
     Private Sub Label142_Click(sender As Object, e As EventArgs) Handles Label142.Click
         Try
-            ' The dialog result is not checked. On Cancel the label still takes the dialog's
-            ' current colour.
-            ColorDialog1.ShowDialog()
+            ' On Cancel the label and color1 are left as they are.
+            If ColorDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             Label142.BackColor() = ColorDialog1.Color()
             ' This is stored as the text of ToArgb, which includes alpha, so opaque white becomes
             ' "-1", not the starting "16777215".
@@ -278,7 +280,7 @@ Partial Public Class Form62
     End Sub
     Private Sub Label161_Click(sender As Object, e As EventArgs) Handles Label161.Click
         Try
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             Label161.BackColor() = ColorDialog1.Color()
             ' This is stored as ToArgb text, the same as color1.
             color2 = Label161.BackColor.ToArgb
