@@ -295,9 +295,9 @@ Partial Public Class Form6
                 ransed = debt - credit
                 test3 = ListBox8.Items.Item(2 * i)
                 ProgressBar1.Value = 50
-                ' A zero limit ends the whole loop, so rows after it are not checked.
+                ' A zero limit skips only this row; the rows after it are still checked.
                 If test3 = 0 Then
-                    Exit For
+                    GoTo fin4
                 Else
                     Label63.Text = "تجاهل وإضافة"
                     If ListBox8.Items.Item(2 * i + 1) = 1 Then
