@@ -33,6 +33,7 @@ Partial Public Class Form39
             Dim v1 As Integer = dsph.Tables(0).Rows.Count - 1
             ' Only exactly one matching row uses the stored photo; zero rows or several rows fall
             ' back to wph.jpg under the pp1 path.
+            Dim old_img As Image = Me.PictureBox1.Image
             If v1 = 0 Then
                 Dim final_photo() As Byte = dsph.Tables(0).Rows(v1)("photo")
                 Dim ms As MemoryStream = New MemoryStream(final_photo)
@@ -40,6 +41,7 @@ Partial Public Class Form39
             Else
                 Me.PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             ' The shown image is re-encoded in its own RawFormat before it is stored in hamzaphp.
             Dim ms5 As MemoryStream = New MemoryStream()
             Me.PictureBox1.Image.Save(ms5, Me.PictureBox1.Image.RawFormat)
@@ -51,9 +53,12 @@ Partial Public Class Form39
             str = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             cmd = New SqlCommand(str, con)
             cmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = im
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
+            Try
+                con.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1070")
         End Try
