@@ -11,9 +11,9 @@ Partial Public Class Form66
             data_set35 = New DataSet()
             data_adapter35.Fill(data_set35)
             ' Rows come back sorted by strmov1, so kk35 is the last index. With only one row kk35
-            ' is 0 and the run loop does not start.
+            ' is 0 and the run loop runs once; an empty table gives -1 and it does not start.
             kk35 = data_set35.Tables(0).Rows.Count - 1
-            If kk35 > 0 Then
+            If kk35 >= 0 Then
                 ' This flag stays 1 while the batch runs. Finally sets it back to 0, so a failure
                 ' in the middle does not leave it on.
                 tadel_o = 1
@@ -304,6 +304,7 @@ Partial Public Class Form66
             Dim i As Integer = data_set4.Tables(0).Rows.Count - 1
             ' The stored logo is used only when exactly one row matches. Otherwise the wph.jpg
             ' file under pp1 is loaded.
+            Dim oldImage As System.Drawing.Image = PictureBox1.Image
             If i = 0 Then
                 Dim imageBytes2 As Byte() = CType(data_set4.Tables(0).Rows(i)("photo"), Byte())
                 Dim imageStream2 As New IO.MemoryStream(imageBytes2)
@@ -311,12 +312,13 @@ Partial Public Class Form66
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Dim ms As New MemoryStream
             ' Saving with RawFormat keeps the image in the format it was loaded in.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
             Dim data() As Byte = ms.ToArray()
             ms.Close()
-            Dim con As New SqlConnection(CSUD)
+            Using con As New SqlConnection(CSUD)
             Dim cmd2 As New SqlCommand
             Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim scm As New SqlCommand(sql, con)
@@ -324,6 +326,7 @@ Partial Public Class Form66
             con.Open()
             scm.ExecuteNonQuery()
             con.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2807")
             MsgBox("يوجد خطأ في الشعار", MsgBoxStyle.Exclamation, "DorroRio - A2807")
