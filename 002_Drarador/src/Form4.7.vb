@@ -95,11 +95,13 @@ Partial Public Class Form4
                         anwar = anwar + data_row2("a_in") - data_row2("a_out")
                     Next
 
-                    ikbal = Val(Label10.Text) * 1 + ((emar * anwar) / (anwar + 1))
+                    ikbal = (CDec(Val(Label10.Text) * 1) + (emar * anwar)) / (anwar + 1)
+                    bnFailed = False
                     ikbal = CDbl(ikbal.ToString("n4"))
                     insert_record_bn(cuur3, nnb, ComboBox7.Text, TextBox1.Text.Trim, "", "", bas42, 1, "", "", "", 0, Label15.Text, "", "", "", "", "", "", 0, 0, "", "", 1, 0, Label15.Text, ComboBox1.Text, 0, 0, dtt1, "آجل", "تكليف إخراج", Label10.Text, emar, TextBox3.Text.Trim, TextBox8.Text.Trim, 0, 0, Label15.Text, 0, 0, ComboBox1.Text, 1, ComboBox5.Text, ToolStripLabel3.Text, DomainUpDown1.Text, 0, 0, Label15.Text, 0, 0, "", 0, 0, orderz, Label10.Text, "", 0, 0, 0, 0, ComboBox19.Text.Trim, "", 0, "Mandated", "i14", 0, 0, 0, 0, 0, 0, 0, bas245, 0)
                     insert_record_bn(cuur3, nnb, ComboBox3.Text, TextBox1.Text.Trim, "", "", bas42, 1, "", "", "", 0, Label10.Text, "", "", "", "", "", "", 0, 0, "", "", 0, 1, Label10.Text, ComboBox2.Text, 0, 0, dtt1, "آجل", "تكليف إدخال", Label10.Text, ikbal, TextBox3.Text.Trim, TextBox8.Text.Trim, 0, 0, Label10.Text, 0, 0, ComboBox2.Text, 1, ComboBox5.Text, ToolStripLabel3.Text, DomainUpDown1.Text, 0, 0, 0, Label10.Text, 0, "", 0, 0, orderz, Label10.Text, "", 0, 0, 0, 0, ComboBox19.Text.Trim, "", 0, "Mandated", "i14", 0, 0, 0, 0, 0, 0, 0, bas245, 0)
 
+                    If bnFailed Then Exit Sub
                     update_mat(TextBox1.Text.Trim)
                     Up_date_mat(TextBox1.Text.Trim, 2)
                 End If
