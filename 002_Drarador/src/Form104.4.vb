@@ -240,8 +240,8 @@ Partial Public Class Form104
 
     Private Sub TextBox9_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox9.KeyPress
         If e.KeyChar = ChrW(Keys.Escape) Then
-            ListBox5.Visible = False
             TextBox9.Text = ""
+            ListBox5.Visible = False
             TextBox9.Select()
             TextBox9.Focus()
             Exit Sub

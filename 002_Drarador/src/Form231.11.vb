@@ -138,11 +138,11 @@ Partial Public Class Form231
     End Sub
 
     Private Sub TextBox16_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox16.KeyPress
-        ' Escape hides the list and clears the text, and clearing the text also runs the
-        ' TextChanged search.
+        ' Escape clears the text, which runs the TextChanged search, and then hides the list that
+        ' search shows.
         If e.KeyChar = ChrW(Keys.Escape) Then
-            ListBox2.Visible = False
             TextBox16.Text = ""
+            ListBox2.Visible = False
             TextBox16.Select()
             TextBox16.Focus()
             Exit Sub
