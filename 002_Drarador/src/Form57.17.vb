@@ -10,6 +10,12 @@ Partial Public Class Form57
     ''' </summary>
     Sub dali_mat()
         Try
+            ' The source is read first, so a failed read drops no local item table.
+            strSQL12 = "select * from treetable1"
+            data_adapter12 = New SqlDataAdapter(strSQL12, CSSD)
+            data_set12 = New DataSet
+            data_adapter12.Fill(data_set12)
+            kk12 = data_set12.Tables(0).Rows.Count - 1
             strSQL11 = "select * from treetable1"
             data_adapter11 = New SqlDataAdapter(strSQL11, CSUD)
             data_set11 = New DataSet
@@ -22,11 +28,6 @@ Partial Public Class Form57
                 ProgressBar1.Value = ppr
             Next
             delet_record1("treetable1")
-            strSQL12 = "select * from treetable1"
-            data_adapter12 = New SqlDataAdapter(strSQL12, CSSD)
-            data_set12 = New DataSet
-            data_adapter12.Fill(data_set12)
-            kk12 = data_set12.Tables(0).Rows.Count - 1
             Dim v(151) As String
             For i5 = 0 To kk12
                 data_row12 = data_set12.Tables(0).Rows(i5)
@@ -60,11 +61,11 @@ Partial Public Class Form57
     ''' </summary>
     Sub dotmat()
         Try
-            delet_record1("drarador014")
             strSQL13 = "select * from drarador014"
             data_adapter13 = New SqlDataAdapter(strSQL13, CSSD)
             data_set13 = New DataSet
             data_adapter13.Fill(data_set13)
+            delet_record1("drarador014")
             kk13 = data_set13.Tables(0).Rows.Count - 1
             Dim v(800) As String
             For i5 = 0 To kk13

@@ -270,16 +270,16 @@ Partial Public Class Form57
     End Sub
     Private Sub Membership()
         Try
-            If RadioButton23.Checked Then
-                ' The wipe runs before the source is read. If the read or the inserts fail, the
-                ' destination keeps only whatever was inserted before the failure.
-                delet_record1("libraa08")
-            End If
             strSQL13 = "select * from libraa08"
             ' This reads all rows of the source table into memory in one go, using CSSD.
             data_adapter13 = New SqlClient.SqlDataAdapter(strSQL13, CSSD)
             data_set13 = New DataSet
             data_adapter13.Fill(data_set13)
+            If RadioButton23.Checked Then
+                ' The wipe runs after the source is read, so a failed read leaves the destination
+                ' as it was. If the inserts fail, it keeps only whatever was inserted before.
+                delet_record1("libraa08")
+            End If
             kk13 = data_set13.Tables(0).Rows.Count - 1
             ' With an empty source, kk13 is -1 and the loop body never runs.
             For i5 = 0 To kk13
@@ -302,14 +302,14 @@ Partial Public Class Form57
     End Sub
     Private Sub Customer_Manager()
         Try
-            If RadioButton23.Checked Then
-                ' The wipe happens before the source read, as in Membership.
-                delet_record1("drarador49")
-            End If
             strSQL13 = "select * from drarador49"
             data_adapter13 = New SqlClient.SqlDataAdapter(strSQL13, CSSD)
             data_set13 = New DataSet
             data_adapter13.Fill(data_set13)
+            If RadioButton23.Checked Then
+                ' The wipe happens after the source read, as in Membership.
+                delet_record1("drarador49")
+            End If
             kk13 = data_set13.Tables(0).Rows.Count - 1
             For i5 = 0 To kk13
                 data_row13 = data_set13.Tables(0).Rows(i5)

@@ -275,6 +275,12 @@ Partial Public Class Form57
     End Sub
     Private Sub dali_hesab()
         Try
+            ' The source is read first, so a failed read drops no local account table.
+            strSQL12 = "select * from treetable"
+            data_adapter12 = New SqlDataAdapter(strSQL12, CSSD)
+            data_set12 = New DataSet
+            data_adapter12.Fill(data_set12)
+            kk12 = data_set12.Tables(0).Rows.Count - 1
             strSQL11 = "select * from treetable"
             data_adapter11 = New SqlDataAdapter(strSQL11, CSUD)
             data_set11 = New DataSet
@@ -288,11 +294,6 @@ Partial Public Class Form57
                 ProgressBar1.Value = ppr
             Next
             delet_record1("treetable")
-            strSQL12 = "select * from treetable"
-            data_adapter12 = New SqlDataAdapter(strSQL12, CSSD)
-            data_set12 = New DataSet
-            data_adapter12.Fill(data_set12)
-            kk12 = data_set12.Tables(0).Rows.Count - 1
 
             For i5 = 0 To kk12
                 data_row12 = data_set12.Tables(0).Rows(i5)
@@ -314,13 +315,13 @@ Partial Public Class Form57
     Private Sub dali_adress()
         Try
 
-            If RadioButton23.Checked = True Then
-                delet_record1("drarador027")
-            End If
             strSQL13 = "select * from drarador027"
             data_adapter13 = New SqlDataAdapter(strSQL13, CSSD)
             data_set13 = New DataSet
             data_adapter13.Fill(data_set13)
+            If RadioButton23.Checked = True Then
+                delet_record1("drarador027")
+            End If
             kk13 = data_set13.Tables(0).Rows.Count - 1
             For i5 = 0 To kk13
                 data_row13 = data_set13.Tables(0).Rows(i5)
