@@ -101,10 +101,12 @@ Partial Public Class Form1
                     con.Close()
                 End Using
 
-                ' Express is tested before the plain edition, and years are tested newest first.
+                ' Express is tested before the plain edition, and years are tested newest first,
+                ' in the product name before " - " only, so a later build-date year does not match.
                 ' If the version text contains none of the listed years, server_kind keeps
                 ' whatever value it already had.
                 If serverVersion.Trim().Contains("Express") Or serverVersion.Trim().Contains("EXPRESS") Then
+                    serverVersion = serverVersion.Split(New String() {" - "}, StringSplitOptions.None)(0)
                     If serverVersion.Trim().Contains("2014") Then
                         server_kind = "SQL Express 2014"
                     ElseIf serverVersion.Trim().Contains("2012") Then
@@ -117,6 +119,7 @@ Partial Public Class Form1
                         server_kind = "SQL Express 2000"
                     End If
                 Else
+                    serverVersion = serverVersion.Split(New String() {" - "}, StringSplitOptions.None)(0)
                     If serverVersion.Trim().Contains("2014") Then
                         server_kind = "SQL Server 2014"
                     ElseIf serverVersion.Trim().Contains("2012") Then
