@@ -84,8 +84,8 @@ Partial Public Class Form231
     ''' <summary>
     ''' Checks t1 against the item code, the second and third unit barcodes, the sub-barcodes in
     ''' libraa14, and then the codes already in DataGridView5. It stops at the first place that
-    ''' matches. Only a match in DataGridView5 sets mkrrr62 to 1; a database match only shows a
-    ''' notice.
+    ''' matches. A match sets mkrrr62 to 1, except a sub-barcode of the item whose code is in
+    ''' TextBox19, after which the grid is still checked.
     ''' </summary>
     Sub chekc_code(ByVal t1 As String)
         Try
@@ -102,6 +102,7 @@ Partial Public Class Form231
 
                 data_row22 = data_set22.Tables(0).Rows(kk22)
                 MsgBox(" هذا الرمز مستخدم في المادة " & data_row22.Item("mname"), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                mkrrr62 = 1
             Else
 
 
@@ -115,6 +116,7 @@ Partial Public Class Form231
                     data_row22 = data_set22.Tables(0).Rows(kk22)
 
                     MsgBox(" هذا الرمز مستخدم باركود وحدة ثانية في المادة " & data_row22.Item("mname"), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                    mkrrr62 = 1
                 Else
                     strSQL22 = "select * from treetable1 where trem11 = @code"
                     data_adapter22 = New SqlClient.SqlDataAdapter(strSQL22, CSUD)
@@ -125,6 +127,7 @@ Partial Public Class Form231
                     If kk22 >= 0 Then
                         data_row22 = data_set22.Tables(0).Rows(kk22)
                         MsgBox(" هذا الرمز مستخدم باركود وحدة ثالثة في المادة " & data_row22.Item("mname"), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                        mkrrr62 = 1
 
                     Else
 
@@ -134,15 +137,14 @@ Partial Public Class Form231
                         data_set22 = New DataSet()
                         data_adapter22.Fill(data_set22)
                         kk22 = data_set22.Tables(0).Rows.Count - 1
-                        If kk22 >= 0 Then
+                        ' A sub-barcode that already belongs to the item whose code is in TextBox19
+                        ' is accepted with no notice, and only the grid is checked in that case.
+                        If kk22 >= 0 AndAlso data_set22.Tables(0).Rows(kk22).Item("taa02") <> TextBox19.Text.Trim Then
                             data_row22 = data_set22.Tables(0).Rows(kk22)
-                            ' A sub-barcode that already belongs to the item named in Label118 is
-                            ' accepted with no notice, and the grid is not checked in that case.
-                            If data_row22.Item("taa07") <> Label118.Text Then
 
-                                MsgBox(" هذا الرمز مستخدم باركود فرعي في المادة " & data_row22.Item("taa07"), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                            MsgBox(" هذا الرمز مستخدم باركود فرعي في المادة " & data_row22.Item("taa07"), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                            mkrrr62 = 1
 
-                            End If
                         Else
 
 
@@ -306,9 +308,8 @@ Partial Public Class Form231
     End Sub
     Private Sub Label142_Click(sender As Object, e As EventArgs) Handles Label142.Click
         Try
-            ' The dialog result is not checked, so on Cancel the label takes ColorDialog1.Color as
-            ' it stands.
-            ColorDialog1.ShowDialog()
+            ' On Cancel the label and color1 are left as they are.
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             Label142.BackColor = ColorDialog1.Color
             ' ToArgb returns a signed Integer, and color1 keeps it as decimal text.
             color1 = Label142.BackColor.ToArgb()
@@ -320,7 +321,7 @@ Partial Public Class Form231
     Private Sub Label161_Click(sender As Object, e As EventArgs) Handles Label161.Click
         Try
 
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             Label161.BackColor = ColorDialog1.Color
             color2 = Label161.BackColor.ToArgb()
         Catch ex As Exception
