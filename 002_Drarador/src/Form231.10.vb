@@ -254,8 +254,8 @@ Partial Public Class Form231
                     If ch = 6 Then
                         GroupBox7.Enabled = True
                         DataGridView4.Rows.Clear()
-                        ' This pads the grid to 51 blank rows, filled by index from drarador43. More
-                        ' than 51 rows throws into the outer handler.
+                        ' This pads the grid to 51 blank rows, filled by index from drarador43. A row
+                        ' is added for each one past the 51st.
                         For pp As Integer = 0 To 50
                             DataGridView4.Rows.Add()
                         Next
@@ -267,6 +267,7 @@ Partial Public Class Form231
                         kk13 = data_set13.Tables(0).Rows.Count - 1
                         For jk As Integer = 0 To kk13
                             data_row13 = data_set13.Tables(0).Rows(jk)
+                            If jk > 50 Then DataGridView4.Rows.Add()
                             DataGridView4.Item(0, jk).Value = data_row13("taa04")
                             DataGridView4.Item(1, jk).Value = data_row13("taa05")
                             DataGridView4.Item(2, jk).Value = data_row13("taa06")
