@@ -111,24 +111,24 @@ Partial Public Class Form123
                     ' and the tree stays only partly built.
                     name_node1 = name_node.Nodes.Add(data_row(4).ToString.Trim)
                     name_node1.NodeFont = New Font("Arial", 10, FontStyle.Bold)
-                    If ch = 0 Then name_node.ImageIndex = 0
-                    If ch = 1 Then name_node.ImageIndex = 1
-                    If ch = 2 Then name_node.ImageIndex = 0
-                    If ch = 3 Then name_node.ImageIndex = 0
-                    If ch = 4 Then name_node.ImageIndex = 3
-                    If ch = 5 Then name_node.ImageIndex = 2
+                    If ch = 0 Then name_node1.ImageIndex = 0
+                    If ch = 1 Then name_node1.ImageIndex = 1
+                    If ch = 2 Then name_node1.ImageIndex = 0
+                    If ch = 3 Then name_node1.ImageIndex = 0
+                    If ch = 4 Then name_node1.ImageIndex = 3
+                    If ch = 5 Then name_node1.ImageIndex = 2
                     name_node1.ForeColor = Color.ForestGreen
                     ProgressBar1.Value = 60
                 ElseIf level1 = 3 Then
 
                     name_node2 = name_node1.Nodes.Add(data_row(4).ToString.Trim)
                     name_node2.NodeFont = New Font("Arial", 10, FontStyle.Bold)
-                    If ch = 0 Then name_node.ImageIndex = 0
-                    If ch = 1 Then name_node.ImageIndex = 1
-                    If ch = 2 Then name_node.ImageIndex = 0
-                    If ch = 3 Then name_node.ImageIndex = 0
-                    If ch = 4 Then name_node.ImageIndex = 3
-                    If ch = 5 Then name_node.ImageIndex = 2
+                    If ch = 0 Then name_node2.ImageIndex = 0
+                    If ch = 1 Then name_node2.ImageIndex = 1
+                    If ch = 2 Then name_node2.ImageIndex = 0
+                    If ch = 3 Then name_node2.ImageIndex = 0
+                    If ch = 4 Then name_node2.ImageIndex = 3
+                    If ch = 5 Then name_node2.ImageIndex = 2
                     name_node2.ForeColor = Color.Indigo
                     ProgressBar1.Value = 40
                 ElseIf level1 = 4 Then
@@ -136,48 +136,48 @@ Partial Public Class Form123
                     name_node3 = name_node2.Nodes.Add(data_row(4).ToString.Trim)
                     name_node3.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node3.ForeColor = Color.Firebrick
-                    If ch = 0 Then name_node.ImageIndex = 0
-                    If ch = 1 Then name_node.ImageIndex = 1
-                    If ch = 2 Then name_node.ImageIndex = 0
-                    If ch = 3 Then name_node.ImageIndex = 0
-                    If ch = 4 Then name_node.ImageIndex = 3
-                    If ch = 5 Then name_node.ImageIndex = 2
+                    If ch = 0 Then name_node3.ImageIndex = 0
+                    If ch = 1 Then name_node3.ImageIndex = 1
+                    If ch = 2 Then name_node3.ImageIndex = 0
+                    If ch = 3 Then name_node3.ImageIndex = 0
+                    If ch = 4 Then name_node3.ImageIndex = 3
+                    If ch = 5 Then name_node3.ImageIndex = 2
                     ProgressBar1.Value = 80
                 ElseIf level1 = 5 Then
 
                     name_node4 = name_node3.Nodes.Add(data_row(4).ToString.Trim)
                     name_node4.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node4.ForeColor = Color.Indigo
-                    If ch = 0 Then name_node.ImageIndex = 0
-                    If ch = 1 Then name_node.ImageIndex = 1
-                    If ch = 2 Then name_node.ImageIndex = 0
-                    If ch = 3 Then name_node.ImageIndex = 0
-                    If ch = 4 Then name_node.ImageIndex = 3
-                    If ch = 5 Then name_node.ImageIndex = 2
+                    If ch = 0 Then name_node4.ImageIndex = 0
+                    If ch = 1 Then name_node4.ImageIndex = 1
+                    If ch = 2 Then name_node4.ImageIndex = 0
+                    If ch = 3 Then name_node4.ImageIndex = 0
+                    If ch = 4 Then name_node4.ImageIndex = 3
+                    If ch = 5 Then name_node4.ImageIndex = 2
                     ProgressBar1.Value = 60
                 ElseIf level1 = 6 Then
 
                     name_node5 = name_node4.Nodes.Add(data_row(4).ToString.Trim)
                     name_node5.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node5.ForeColor = Color.Indigo
-                    If ch = 0 Then name_node.ImageIndex = 0
-                    If ch = 1 Then name_node.ImageIndex = 1
-                    If ch = 2 Then name_node.ImageIndex = 0
-                    If ch = 3 Then name_node.ImageIndex = 0
-                    If ch = 4 Then name_node.ImageIndex = 3
-                    If ch = 5 Then name_node.ImageIndex = 2
+                    If ch = 0 Then name_node5.ImageIndex = 0
+                    If ch = 1 Then name_node5.ImageIndex = 1
+                    If ch = 2 Then name_node5.ImageIndex = 0
+                    If ch = 3 Then name_node5.ImageIndex = 0
+                    If ch = 4 Then name_node5.ImageIndex = 3
+                    If ch = 5 Then name_node5.ImageIndex = 2
                     ProgressBar1.Value = 60
                 ElseIf level1 = 7 Then
 
                     name_node6 = name_node5.Nodes.Add(data_row(4).ToString.Trim)
                     name_node6.NodeFont = New Font("Arial", 10, FontStyle.Bold)
                     name_node6.ForeColor = Color.Indigo
-                    If ch = 0 Then name_node.ImageIndex = 0
-                    If ch = 1 Then name_node.ImageIndex = 1
-                    If ch = 2 Then name_node.ImageIndex = 0
-                    If ch = 3 Then name_node.ImageIndex = 0
-                    If ch = 4 Then name_node.ImageIndex = 3
-                    If ch = 5 Then name_node.ImageIndex = 2
+                    If ch = 0 Then name_node6.ImageIndex = 0
+                    If ch = 1 Then name_node6.ImageIndex = 1
+                    If ch = 2 Then name_node6.ImageIndex = 0
+                    If ch = 3 Then name_node6.ImageIndex = 0
+                    If ch = 4 Then name_node6.ImageIndex = 3
+                    If ch = 5 Then name_node6.ImageIndex = 2
                     ProgressBar1.Value = 60
                 End If
 

@@ -200,20 +200,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node1.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node1.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node1.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     End If
 
                     name_node1.ForeColor = Color.ForestGreen
@@ -237,20 +237,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node2.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node2.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node2.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     End If
                     name_node2.ForeColor = Color.Indigo
 
@@ -272,20 +272,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node3.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node3.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node3.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     End If
 
                 ElseIf ccc = 5 Then
@@ -306,20 +306,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node4.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node4.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node4.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     End If
 
                 ElseIf ccc = 6 Then
@@ -340,20 +340,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node5.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node5.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node5.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     End If
 
                 ElseIf ccc = 7 Then
@@ -374,20 +374,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node6.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node6.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node6.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     End If
 
                 ElseIf ccc = 8 Then
@@ -408,20 +408,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node7.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node7.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node7.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node7.ImageIndex = 0
                     End If
 
                 ElseIf ccc = 9 Then
@@ -442,20 +442,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node8.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node8.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node8.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node8.ImageIndex = 0
                     End If
 
                 ElseIf ccc = 10 Then
@@ -476,20 +476,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node9.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node9.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node9.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node9.ImageIndex = 0
                     End If
 
 
@@ -511,20 +511,20 @@ Partial Public Class Form231
                     If ch = 0 Then
 
 
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     ElseIf ch = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node10.ImageIndex = 1
                     ElseIf ch = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     ElseIf ch = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     ElseIf ch = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node10.ImageIndex = 3
                     ElseIf ch = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node10.ImageIndex = 2
 
                     Else
-                        name_node.ImageIndex = 0
+                        name_node10.ImageIndex = 0
                     End If
                 End If
 

@@ -154,17 +154,17 @@ Partial Public Class Form48
                     name_node1.ForeColor = Color.ForestGreen
 
                     If node_type = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf node_type = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node1.ImageIndex = 1
                     ElseIf node_type = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf node_type = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node1.ImageIndex = 0
                     ElseIf node_type = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node1.ImageIndex = 3
                     ElseIf node_type = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node1.ImageIndex = 2
                     End If
 
                 ElseIf name_level = 3 Then
@@ -179,17 +179,17 @@ Partial Public Class Form48
                     name_node2.ForeColor = Color.Indigo
 
                     If node_type = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf node_type = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node2.ImageIndex = 1
                     ElseIf node_type = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf node_type = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node2.ImageIndex = 0
                     ElseIf node_type = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node2.ImageIndex = 3
                     ElseIf node_type = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node2.ImageIndex = 2
                     End If
 
                 ElseIf name_level = 4 Then
@@ -204,17 +204,17 @@ Partial Public Class Form48
                     name_node3.ForeColor = Color.Firebrick
 
                     If node_type = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf node_type = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node3.ImageIndex = 1
                     ElseIf node_type = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf node_type = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node3.ImageIndex = 0
                     ElseIf node_type = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node3.ImageIndex = 3
                     ElseIf node_type = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node3.ImageIndex = 2
                     End If
 
                 ElseIf name_level = 5 Then
@@ -229,17 +229,17 @@ Partial Public Class Form48
                     name_node4.ForeColor = Color.Indigo
 
                     If node_type = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf node_type = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node4.ImageIndex = 1
                     ElseIf node_type = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf node_type = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node4.ImageIndex = 0
                     ElseIf node_type = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node4.ImageIndex = 3
                     ElseIf node_type = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node4.ImageIndex = 2
                     End If
 
                 ElseIf name_level = 6 Then
@@ -254,17 +254,17 @@ Partial Public Class Form48
                     name_node5.ForeColor = Color.Indigo
 
                     If node_type = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf node_type = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node5.ImageIndex = 1
                     ElseIf node_type = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf node_type = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node5.ImageIndex = 0
                     ElseIf node_type = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node5.ImageIndex = 3
                     ElseIf node_type = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node5.ImageIndex = 2
                     End If
 
                 ElseIf name_level = 7 Then
@@ -279,17 +279,17 @@ Partial Public Class Form48
                     name_node6.ForeColor = Color.Indigo
 
                     If node_type = 0 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf node_type = 1 Then
-                        name_node.ImageIndex = 1
+                        name_node6.ImageIndex = 1
                     ElseIf node_type = 2 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf node_type = 3 Then
-                        name_node.ImageIndex = 0
+                        name_node6.ImageIndex = 0
                     ElseIf node_type = 4 Then
-                        name_node.ImageIndex = 3
+                        name_node6.ImageIndex = 3
                     ElseIf node_type = 5 Then
-                        name_node.ImageIndex = 2
+                        name_node6.ImageIndex = 2
                     End If
                 End If
             Next
