@@ -1528,7 +1528,7 @@ Partial Public Class Form62
         ElseIf ComboBox17.Text = "جملة" Then
             Label185.Text = Val(TextBox11.Text.Trim) : Label182.Text = Val(TextBox46.Text.Trim) : Label177.Text = Val(TextBox64.Text.Trim)
         Else
-            Label185.Text = Val(TextBox6.Text.Trim) : Label182.Text = Val(TextBox61.Text.Trim) : Label177.Text = Val(TextBox60.Text.Trim)
+            Label185.Text = Val(TextBox6.Text.Trim) : Label182.Text = Val(TextBox23.Text.Trim) : Label177.Text = Val(TextBox60.Text.Trim)
         End If
     End Sub
 End Class
