@@ -34,6 +34,8 @@ Partial Public Class Form80
                     ' dialog. For example, "C:\data\costs.xls" (17) minus "costs.xls" (9) minus 1
                     ' gives "C:\data".
                     naem62_3 = pthfile.Substring(0, pthfile.Length - a4 - 1)
+                Else
+                    Exit Sub
                 End If
             Catch ex As Exception
                 Exit Sub
