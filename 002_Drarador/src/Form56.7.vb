@@ -17,9 +17,9 @@ Partial Public Class Form56
     ''' </summary>
     Private Sub Label68_MouseMove(sender As Object, e As MouseEventArgs)
 
-        Label63.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label62.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
-        Label60.Font = New Font("Traditional Arabic", 11, FontStyle.Bold)
+        Label63.Font = tabFont
+        Label62.Font = tabFont
+        Label60.Font = tabFont
     End Sub
 
 
@@ -28,18 +28,18 @@ Partial Public Class Form56
         ' Resets all three labels to plain bold first, so only the label underlined on the next
         ' line stays underlined.
         Label68_MouseMove(sender, e1)
-        Label60.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label60.Font = tabFontU
     End Sub
     Private Sub Label62_MouseMove(sender As Object, e As MouseEventArgs) Handles Label62.MouseMove
         Dim e1 As MouseEventArgs
         Label68_MouseMove(sender, e1)
-        Label62.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label62.Font = tabFontU
 
     End Sub
     Private Sub Label63_MouseMove(sender As Object, e As MouseEventArgs) Handles Label63.MouseMove
         Dim e1 As MouseEventArgs
         Label68_MouseMove(sender, e1)
-        Label63.Font = New Font("Traditional Arabic", 11, FontStyle.Bold Or FontStyle.Underline)
+        Label63.Font = tabFontU
 
     End Sub
 End Class
