@@ -121,6 +121,7 @@ Partial Public Class Form6
 
             Dim oconnect As New SqlConnection(m_ConnectString)
             oconnect.Open()
+            oconnect.Close()
 
             data_adapter = New SqlDataAdapter(strSQL, m_ConnectString)
             data_set = New DataSet
@@ -174,6 +175,7 @@ Partial Public Class Form6
                 Dim query6 As String = "select * from [" & name1.Replace("]", "]]") & "]"
                 Dim oconnect4 As New SqlConnection(CSUD)
                 oconnect4.Open()
+                oconnect4.Close()
                 Dim data_adapter1 As New SqlDataAdapter(query6, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
@@ -295,6 +297,7 @@ Partial Public Class Form6
 
             oconnect = New SqlConnection(m_ConnectString)
             oconnect.Open()
+            oconnect.Close()
 
             Dim odata_adapter As New SqlDataAdapter(strSQL, m_ConnectString)
             odata_adapter.Fill(data_set2)

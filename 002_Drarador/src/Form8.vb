@@ -287,6 +287,7 @@ Partial Public Class Form8
                 query = "select * from " & name1
                 Dim data_command As New SqlClient.SqlConnection(CSUD)
                 data_command.Open()
+                data_command.Close()
                 data_adapter = New SqlClient.SqlDataAdapter(query, CSUD)
                 data_set = New DataSet()
                 data_adapter.Fill(data_set)
