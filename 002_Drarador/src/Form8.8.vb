@@ -198,6 +198,7 @@ Partial Public Class Form8
                 End If
             ElseIf xx = 1 And DataGrid1(rowNumber, 1).ToString <> "" Then
                 xx = 0
+                yy = rowNumber
                 Dim da As SqlClient.SqlDataAdapter
                 Dim dataset_acount As New DataSet
                 Dim selcmd As String
@@ -261,8 +262,8 @@ Partial Public Class Form8
                     Exit Sub
                 End Try
             Else
-                ' yy is updated only in this branch, so xx stays 1 after a row change until either
-                ' this branch or the branch above runs.
+                ' yy is updated in this branch and in the lookup branch above, so xx stays 1 after a
+                ' row change until one of them runs.
                 yy = rowNumber
                 f = DataGrid1.VisibleRowCount
             End If
