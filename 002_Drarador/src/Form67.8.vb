@@ -45,10 +45,10 @@ Partial Public Class Form67
                 If bas741 <> "" Then q3 = convertTohex("02", bas741)
                 '----date iso8601---000------------
                 q4 = ""
-                AA = Format(DateTimePicker1.Value, "yyyy-MM-dd")
-                BB = Format(DateTimePicker1.Value, "HH:mm:ss")
-                ' Gives yyyy-MM-ddTHH:mm:ss with a literal Z appended. HH is 24-hour, and Format
-                ' uses the current culture's calendar.
+                AA = Format(DateTimePicker1.Value.ToUniversalTime(), "yyyy-MM-dd")
+                BB = Format(DateTimePicker1.Value.ToUniversalTime(), "HH:mm:ss")
+                ' Gives the UTC time as yyyy-MM-ddTHH:mm:ss with a Z appended. HH is 24-hour, and
+                ' Format uses the current culture's calendar.
                 qr002 = AA + "T" + BB + "Z"
                 If qr002 <> "" Then q4 = convertTohex("03", qr002)
                 '----total with vat---111--------------
@@ -95,7 +95,11 @@ Partial Public Class Form67
                 ' underneath.
                 blackboxGraph.FillRectangle(Brushes.White, logoX, logoY, logoWidthConstrain, logoHeightConstrain)
                 blackboxGraph.DrawImage(img, logoX, logoY, logoWidthConstrain, logoHeightConstrain)
+                blackboxGraph.Dispose()
+                img.Dispose()
+                Dim oldImage As Image = PictureBox9.Image
                 PictureBox9.Image = finalImg
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             Else
                 Dim ttt As String
                 Dim q1, q3, q4, q5, q6 As String
@@ -256,6 +260,8 @@ Partial Public Class Form67
             Dim blackboxGraph = Graphics.FromImage(finalImg)
             blackboxGraph.FillRectangle(Brushes.White, logoX, logoY, logoWidthConstrain, logoHeightConstrain)
             blackboxGraph.DrawImage(img, logoX, logoY, logoWidthConstrain, logoHeightConstrain)
+            blackboxGraph.Dispose()
+            img.Dispose()
             PictureBox9.Image = finalImg
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A5351")
