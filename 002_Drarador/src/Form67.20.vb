@@ -782,6 +782,19 @@ Partial Public Class Form67
                     End If
                     n = n + j
                 End If
+                If bas194 = "1" Then
+                    str = data_row21("sum2")
+                    j = bas207
+                    If bas204 = "1" Then
+                        graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + w + lqty))
+                    End If
+                    If bas234 = "1" Then
+                        graphicsObj.DrawString(str, fontprint11, Brushes.Black, New RectangleF(n, l + 1, j, i + w), Centerformat9)
+                    Else
+                        graphicsObj.DrawString(str, fontprint10, Brushes.Black, New RectangleF(n, l + 1, j, i + w), Centerformat9)
+                    End If
+                    n = n + j
+                End If
 
                 ' The item name comes from ppu1 in modes 1 and 3 and from bill12 in mode 2.
                 If bas193 = "1" Then

@@ -618,6 +618,19 @@ Partial Public Class Form67
                     End If
                     p = p + font_height1
                 End If
+                If bas194 = "1" Then
+                    String_printer = data_row21.Item("sum2")
+                    font_height1 = bas207
+                    If bas204 = "1" Then
+                        g3.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(p, y, font_height1, row_height))
+                    End If
+                    If bas234 = "1" Then
+                        g3.DrawString(String_printer, drawFont7, Brushes.Black, New RectangleF(p, y + 1, font_height1, font_height + y1), sf7)
+                    Else
+                        g3.DrawString(String_printer, drawFont2, Brushes.Black, New RectangleF(p, y + 1, font_height1, font_height + y1), sf7)
+                    End If
+                    p = p + font_height1
+                End If
                 ' The name cell stacks ppu1, then bill12, then amo1 when bas192 is "1". Each block
                 ' starts where the one above ends, grown by its own wrap height, y1 or V.
                 If bas193 = "1" Then
