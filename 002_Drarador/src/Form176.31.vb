@@ -1290,11 +1290,11 @@ Partial Public Class Form176
             End If
             ' ------------------
             Dim template_3 As String = ""
-            qr1 = Format(DateTimePicker1.Value, "yyyy-MM-dd")
-            qr2 = Format(DateTimePicker2.Value, "HH:mm:ss")
+            qr1 = Format(DateTimePicker1.Value.Date.Add(DateTimePicker2.Value.TimeOfDay).ToUniversalTime(), "yyyy-MM-dd")
+            qr2 = Format(DateTimePicker1.Value.Date.Add(DateTimePicker2.Value.TimeOfDay).ToUniversalTime(), "HH:mm:ss")
             qr002 = qr1 + " " + qr2
             ' The time stamp is the date from DateTimePicker1 and the time from DateTimePicker2,
-            ' in the form yyyy-MM-ddTHH:mm:ssZ with 24-hour time.
+            ' converted to UTC, in the form yyyy-MM-ddTHH:mm:ssZ with 24-hour time.
             qr002 = qr1 + "T" + qr2 + "Z"
             If qr002 <> "" Then
                 template_3 = convertTohex("03", qr002)
@@ -1369,6 +1369,8 @@ Partial Public Class Form176
 
                     ' Draw the logo onto the QR code bitmap
                     qrGraphics.DrawImage(bmp, logoLocation.X, logoLocation.Y, logoSize.Width, logoSize.Height)
+                    qrGraphics.Dispose()
+                    bmp.Dispose()
 
                     ' Display the result in your application.
                     PictureBox7.Image = finalBitmap
@@ -1557,6 +1559,8 @@ Partial Public Class Form176
 
             ' Draw the logo onto the QR code bitmap
             qrGraphics.DrawImage(bmp, logoLocation.X, logoLocation.Y, logoSize.Width, logoSize.Height)
+            qrGraphics.Dispose()
+            bmp.Dispose()
 
             ' Display the result in your application.
             PictureBox7.Image = finalBitmap
