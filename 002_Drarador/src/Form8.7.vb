@@ -76,7 +76,7 @@ Partial Public Class Form8
             data_set35 = New DataSet
             data_adapter35.Fill(data_set35)
             kk35 = data_set35.Tables(0).Rows.Count - 1
-            If kk35 > 0 Then
+            If kk35 >= 0 Then
                 For rj = 0 To kk35
                     data_row35 = data_set35.Tables(0).Rows(rj)
                     n22 = Val(data_row35.Item("bnumber"))
