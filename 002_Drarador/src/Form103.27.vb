@@ -321,9 +321,12 @@ Partial Public Class Form103
             cmd.Parameters.AddWithValue("@taa01", If(rem1, ""))
             cmd.Parameters.AddWithValue("@taa02", If(rem2, ""))
             cmd.Parameters.AddWithValue("@taa03", If(serial, ""))
-            conn.Open()
-            cmd.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5353")
@@ -354,9 +357,12 @@ Partial Public Class Form103
                 Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
                 Dim thecmd1 As New SqlCommand(sql, thecon)
                 thecmd1.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = pic
-                thecon.Open()
-                thecmd1.ExecuteNonQuery()
-                thecon.Close()
+                Try
+                    thecon.Open()
+                    thecmd1.ExecuteNonQuery()
+                Finally
+                    thecon.Close()
+                End Try
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5208")
             End Try
@@ -376,9 +382,12 @@ Partial Public Class Form103
                     Dim sql As String = "INSERT INTO hamzaphp1(Photo)VALUES (@Photo)"
                     Dim thecmd1 As New SqlCommand(sql, thecon)
                     thecmd1.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = pic
-                    thecon.Open()
-                    thecmd1.ExecuteNonQuery()
-                    thecon.Close()
+                    Try
+                        thecon.Open()
+                        thecmd1.ExecuteNonQuery()
+                    Finally
+                        thecon.Close()
+                    End Try
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5188")
@@ -398,9 +407,12 @@ Partial Public Class Form103
                 Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
                 Dim thecmd1 As New SqlCommand(sql, thecon)
                 thecmd1.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = pic
-                thecon.Open()
-                thecmd1.ExecuteNonQuery()
-                thecon.Close()
+                Try
+                    thecon.Open()
+                    thecmd1.ExecuteNonQuery()
+                Finally
+                    thecon.Close()
+                End Try
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5207")
             End Try

@@ -710,9 +710,12 @@ Public Class Form108
             yy1 = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim ap1 As SqlCommand = New SqlCommand(yy1, oCon_img)
             ap1.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = data
-            oCon_img.Open()
-            ap1.ExecuteNonQuery()
-            oCon_img.Close()
+            Try
+                oCon_img.Open()
+                ap1.ExecuteNonQuery()
+            Finally
+                oCon_img.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2938")
         End Try

@@ -1220,6 +1220,7 @@ Partial Public Class Form115
             Dim kk As Integer = data_set4.Tables(0).Rows.Count - 1
             ' Only exactly one match uses the stored bytes. No match or duplicates both fall back
             ' to the default file.
+            Dim old_img As Image = Me.PictureBox1.Image
             If kk = 0 Then
                 Dim bytQRCodeHave() As Byte
 
@@ -1229,6 +1230,7 @@ Partial Public Class Form115
             Else
                 Me.PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
             Dim ms As New System.IO.MemoryStream()
             ' The image is written back in the format it was loaded in, before it goes into the
@@ -1244,9 +1246,12 @@ Partial Public Class Form115
             Dim strSqlz As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim myCmdz As New SqlClient.SqlCommand(strSqlz, myConnz)
             myCmdz.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = barrImg
-            myConnz.Open()
-            myCmdz.ExecuteNonQuery()
-            myConnz.Close()
+            Try
+                myConnz.Open()
+                myCmdz.ExecuteNonQuery()
+            Finally
+                myConnz.Close()
+            End Try
 
         Catch myerror As Exception
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - R1168")

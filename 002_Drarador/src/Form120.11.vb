@@ -239,6 +239,7 @@ Partial Public Class Form120
             data_adapter4.Fill(data_set4)
             Dim kkz As Integer = data_set4.Tables(0).Rows.Count - 1
             ' Only exactly one stored row is used; none or several fall back to wph.jpg under pp1.
+            Dim old_img As Image = PictureBox1.Image
             If kkz = 0 Then
                 Dim x As Byte() = CType(data_set4.Tables(0).Rows(kkz)("photo"), Byte())
 
@@ -247,6 +248,7 @@ Partial Public Class Form120
             Else
                 PictureBox1.Image = Bitmap.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
             ' The image is re-encoded in its own format and written as the one row of hamzaphp.
             Dim ms1 As MemoryStream = New MemoryStream()
@@ -259,9 +261,12 @@ Partial Public Class Form120
                                       & "VALUES (@Photo)"
             Dim cmm As SqlCommand = New SqlCommand(strInsert, sqlcon1)
             cmm.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = data
-            sqlcon1.Open()
-            cmm.ExecuteNonQuery()
-            sqlcon1.Close()
+            Try
+                sqlcon1.Open()
+                cmm.ExecuteNonQuery()
+            Finally
+                sqlcon1.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2871")

@@ -178,6 +178,7 @@ Partial Public Class Form144
             i = data_set4.Tables(0).Rows.Count - 1
 
             ' No match or more than one match both fall back to the default picture.
+            Dim old_img As Image = PictureBox1.Image
             If i = 0 Then
                 Dim image_data As Byte() = data_set4.Tables(0).Rows(i)("photo")
                 Dim image_stream As New System.IO.MemoryStream(image_data)
@@ -187,6 +188,7 @@ Partial Public Class Form144
                 ' separator.
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
             Dim mm As New MemoryStream()
             ' RawFormat keeps the encoding the image was loaded with, so the stored bytes match

@@ -373,15 +373,19 @@ Partial Public Class Form165
             img.Save(stream, img.RawFormat)
             Dim Bytes() As Byte = stream.ToArray()
             stream.Close()
+            img.Dispose()
             Dim conn As New SqlConnection(CSUD)
             Dim cmd As New SqlCommand
 
             Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim comm As New SqlCommand(sql, conn)
             comm.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = Bytes
-            conn.Open()
-            comm.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                comm.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
 
         Catch ex As Exception
             ' Any failure here is only shown in a message box, and the caller still opens the

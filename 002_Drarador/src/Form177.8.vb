@@ -330,6 +330,7 @@ Partial Public Class Form177
             r = data_set4.Tables(0).Rows.Count - 1
             ' Exactly one stored logo for this kind is used; with none or several, wph.jpg under
             ' pp1 is loaded instead.
+            Dim old_img As Image = PictureBox1.Image
             If r = 0 Then
                 Dim MyImages As Byte() = data_set4.Tables(0).Rows(r)("photo")
                 ' The stream is left open because an Image built by Image.FromStream needs its
@@ -339,6 +340,7 @@ Partial Public Class Form177
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
             Dim Str01 As New MemoryStream()
             ' RawFormat keeps the image in the format it was loaded in, rather than converting it.

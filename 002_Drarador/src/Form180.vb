@@ -920,6 +920,7 @@ chek21:
             kk4 = data_set4.Tables(0).Rows.Count - 1
             ' A single stored picture for this report title is used. Zero or several matches fall
             ' back to wph.jpg under pp1.
+            Dim old_img As Image = PictureBox1.Image
             If kk4 = 0 Then
                 Dim ccc() As Byte
                 ccc = CType(data_set4.Tables(0).Rows(kk4)("photo"), Byte())
@@ -928,6 +929,7 @@ chek21:
             Else
                 PictureBox1.Image = System.Drawing.Bitmap.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
             Dim mstream003 As New System.IO.MemoryStream()
 

@@ -917,9 +917,12 @@ Public Class Form188
             sSQL1 = "INSERT INTO hamzaphp(" & "Photo" & ")VALUES (@Photo)"
             Dim cmd As New SqlCommand(sSQL1, oConn1)
             cmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = arrPicture
-            oConn1.Open()
-            cmd.ExecuteNonQuery()
-            oConn1.Close()
+            Try
+                oConn1.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                oConn1.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1062")
         End Try

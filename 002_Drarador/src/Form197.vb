@@ -1096,9 +1096,12 @@ Public Class Form197
             Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim cmd1 As New SqlCommand(sql, conn)
             cmd1.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = data
-            conn.Open()
-            cmd1.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                cmd1.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "DorroRio - A4465")
         End Try

@@ -63,6 +63,7 @@ Partial Public Class Form20
             Dim photoCount As Integer = data_set4.Tables(0).Rows.Count - 1
             ' Rows.Count - 1 is zero only when exactly one row matches. With no match or several
             ' matches, the default image file under pp1 is shown instead.
+            Dim old_img As Image = PictureBox1.Image
             If photoCount = 0 Then
                 Dim PhotoArray() As Byte = CType(data_set4.Tables(0).Rows(photoCount)("photo"), Byte())
                 Dim ms As New IO.MemoryStream(PhotoArray)
@@ -70,6 +71,7 @@ Partial Public Class Form20
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             ' Whichever image was loaded, stored or default, is re-encoded in its own format and
             ' written to hamzaphp.
             Dim stream As New System.IO.MemoryStream

@@ -638,6 +638,7 @@ hh:
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             kk4 = data_set4.Tables(0).Rows.Count - 1
+            Dim old_img As Image = PictureBox1.Image
             If kk4 = 0 Then
                 Dim arrImage As Byte() = data_set4.Tables(0).Rows(kk4)("photo")
                 Dim mstream As New System.IO.MemoryStream(arrImage)
@@ -645,6 +646,7 @@ hh:
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             Dim data As Byte()
             Dim mstream2 As New System.IO.MemoryStream()
             ' Re-encodes in the image's own format before storing the bytes.
@@ -656,9 +658,12 @@ hh:
             Dim sql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim cmd As New SqlCommand(sql, connection)
             cmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = data
-            connection.Open()
-            cmd.ExecuteNonQuery()
-            connection.Close()
+            Try
+                connection.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                connection.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4536")
         End Try

@@ -216,6 +216,7 @@ Partial Public Class Form215
             recordCount = data_set4.Tables(0).Rows.Count - 1
             ' recordCount is the row count minus one, so 0 means exactly one match. With more than
             ' one match, the image already in PictureBox1 is saved unchanged.
+            Dim old_img As Image = PictureBox1.Image
             If recordCount = 0 Then
 
                 Dim ByteArr1(-1) As Byte
@@ -227,6 +228,7 @@ Partial Public Class Form215
 
 
             End If
+            If old_img IsNot Nothing AndAlso old_img IsNot PictureBox1.Image Then old_img.Dispose()
             Dim ImageStream As New IO.MemoryStream
             ' If PictureBox1 has no image here, Save throws and the Catch below shows the message.
             PictureBox1.Image.Save(ImageStream, PictureBox1.Image.RawFormat)
@@ -238,9 +240,12 @@ Partial Public Class Form215
             Dim strSql As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Command = New SqlCommand(strSql, Connection)
             Command.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = Arr
-            Connection.Open()
-            Command.ExecuteNonQuery()
-            Connection.Close()
+            Try
+                Connection.Open()
+                Command.ExecuteNonQuery()
+            Finally
+                Connection.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4016")
         End Try

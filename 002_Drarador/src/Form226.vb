@@ -380,9 +380,12 @@ Public Class Form226
             Dim sQry3 As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim cmd3 As New SqlClient.SqlCommand(sQry3, oConn3)
             cmd3.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = byteImage3
-            oConn3.Open()
-            cmd3.ExecuteNonQuery()
-            oConn3.Close()
+            Try
+                oConn3.Open()
+                cmd3.ExecuteNonQuery()
+            Finally
+                oConn3.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4790")
         End Try

@@ -172,6 +172,7 @@ Partial Public Class Form227
             ' Only a single matching row is decoded. No match or duplicate rows fall back to
             ' wph.jpg under pp1.
             Dim x As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim old_img As Image = PictureBox1.Image
             If x = 0 Then
                 Dim picbin1 As Byte() = data_set4.Tables(0).Rows(x)("photo")
                 ' The stream is left open because an Image made by FromStream needs its source
@@ -181,6 +182,7 @@ Partial Public Class Form227
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             Dim ms As New System.IO.MemoryStream()
             ' RawFormat keeps the encoding the image was loaded in rather than converting it.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
@@ -190,9 +192,12 @@ Partial Public Class Form227
             Dim intResult As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim sqlCmdIns As New SqlCommand(intResult, sqlCONN)
             sqlCmdIns.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = ray
-            sqlCONN.Open()
-            sqlCmdIns.ExecuteNonQuery()
-            sqlCONN.Close()
+            Try
+                sqlCONN.Open()
+                sqlCmdIns.ExecuteNonQuery()
+            Finally
+                sqlCONN.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4016")
         End Try

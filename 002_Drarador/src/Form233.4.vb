@@ -223,6 +223,7 @@ Partial Public Class Form233
             Dim iLastRow As Integer = dsx.Tables(0).Rows.Count - 1
             ' Only exactly one match uses the stored photo. No match or several matches fall back
             ' to wph.jpg under pp1.
+            Dim old_img As Image = PictureBox1.Image
             If iLastRow = 0 Then
                 Dim datax() As Byte = dsx.Tables(0).Rows(iLastRow)("photo")
                 Dim stream2 As New System.IO.MemoryStream(datax)
@@ -230,6 +231,7 @@ Partial Public Class Form233
             Else
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             ' Whichever source was used, the image is saved back to bytes in its own RawFormat, so
             ' each call without an error inserts one hamzaphp row.
             Dim ms As New System.IO.MemoryStream()
@@ -240,9 +242,12 @@ Partial Public Class Form233
             Dim sq As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim com As New SqlCommand(sq, conn)
             com.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = arrImage
-            conn.Open()
-            com.ExecuteNonQuery()
-            conn.Close()
+            Try
+                conn.Open()
+                com.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1067")
         End Try

@@ -422,9 +422,12 @@ Partial Public Class Form241
             Dim strSqlz As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim myCmdz As New SqlClient.SqlCommand(strSqlz, myConnz)
             myCmdz.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = barrImg
-            myConnz.Open()
-            myCmdz.ExecuteNonQuery()
-            myConnz.Close()
+            Try
+                myConnz.Open()
+                myCmdz.ExecuteNonQuery()
+            Finally
+                myConnz.Close()
+            End Try
 
         Catch myerror As Exception
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - R1168")

@@ -586,9 +586,12 @@ Public Class Form243
             Dim Str As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim Cmd1 = New SqlCommand(Str, Conn)
             Cmd1.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = Imge1
-            Conn.Open()
-            Cmd1.ExecuteNonQuery()
-            Conn.Close()
+            Try
+                Conn.Open()
+                Cmd1.ExecuteNonQuery()
+            Finally
+                Conn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5393")
         End Try

@@ -268,9 +268,12 @@ Partial Public Class Form251
 
             oCmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = byData
             '======================= 
-            cnn.Open()
-            oCmd.ExecuteNonQuery()
-            cnn.Close()
+            Try
+                cnn.Open()
+                oCmd.ExecuteNonQuery()
+            Finally
+                cnn.Close()
+            End Try
             '===========================
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5353")
@@ -311,9 +314,12 @@ Partial Public Class Form251
             cm.Parameters.AddWithValue("@taa02", If(r_tel, ""))
             cm.Parameters.AddWithValue("@taa03", If(a3, ""))
 
-            cn.Open()
-            cm.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cn.Open()
+                cm.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5353")
         End Try
@@ -351,9 +357,12 @@ Partial Public Class Form251
 
                 oCmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = byData
                 '======================= 
-                cnn.Open()
-                oCmd.ExecuteNonQuery()
-                cnn.Close()
+                Try
+                    cnn.Open()
+                    oCmd.ExecuteNonQuery()
+                Finally
+                    cnn.Close()
+                End Try
                 '===========================
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5208")
@@ -385,9 +394,12 @@ Partial Public Class Form251
 
                     oCmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = byData
                     '======================= 
-                    cnn.Open()
-                    oCmd.ExecuteNonQuery()
-                    cnn.Close()
+                    Try
+                        cnn.Open()
+                        oCmd.ExecuteNonQuery()
+                    Finally
+                        cnn.Close()
+                    End Try
                     '===========================
                 End If
             Catch ex As Exception
@@ -419,9 +431,12 @@ Partial Public Class Form251
 
                 oCmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = byData
                 '======================= 
-                cnn.Open()
-                oCmd.ExecuteNonQuery()
-                cnn.Close()
+                Try
+                    cnn.Open()
+                    oCmd.ExecuteNonQuery()
+                Finally
+                    cnn.Close()
+                End Try
                 '===========================
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5207")

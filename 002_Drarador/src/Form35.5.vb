@@ -266,9 +266,12 @@ Partial Public Class Form35
             Dim param As New SqlParameter("@Photo", SqlDbType.Image)
             param.Value = picture
             sqlCmd.Parameters.Add(param)
-            dbConnection.Open()
-            sqlCmd.ExecuteNonQuery()
-            dbConnection.Close()
+            Try
+                dbConnection.Open()
+                sqlCmd.ExecuteNonQuery()
+            Finally
+                dbConnection.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, 48 + 0, "DorroRio - R1067")
         End Try

@@ -206,9 +206,12 @@ Public Class Form36
             Dim strQuery As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             cmd = New SqlCommand(strQuery, cn)
             cmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = img1
-            cn.Open()
-            cmd.ExecuteNonQuery()
-            cn.Close()
+            Try
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5322")
         End Try

@@ -470,6 +470,7 @@ Partial Public Class Form43
             Dim ss As Integer = data_set4.Tables(0).Rows.Count - 1
 
             ' Zero matches or several matches both take the file fallback.
+            Dim old_img As Image = PictureBox1.Image
             If ss = 0 Then
                 Dim arrImage As Byte() = data_set4.Tables(0).Rows(ss)("photo")
                 Dim ms As New System.IO.MemoryStream(arrImage)
@@ -477,6 +478,7 @@ Partial Public Class Form43
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
 
             Dim ms1 As New System.IO.MemoryStream()
@@ -498,10 +500,13 @@ Partial Public Class Form43
 
             ' The connection is opened only after the command and its parameter are ready, and it
             ' is closed right after the insert.
-            cnn.Open()
-            cmd.ExecuteNonQuery()
+            Try
+                cnn.Open()
+                cmd.ExecuteNonQuery()
 
-            cnn.Close()
+            Finally
+                cnn.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1062")

@@ -874,6 +874,7 @@ Public Class Form5
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             Dim k88 As Integer = data_set4.Tables(0).Rows.Count - 1
+            Dim old_img As Image = PictureBox8.Image
             If k88 = 0 Then
                 Dim b1() As Byte
                 b1 = data_set4.Tables(0).Rows(k88).Item("photo")
@@ -884,6 +885,7 @@ Public Class Form5
                 ' pp1. If that file is absent, FromFile throws and the Catch reports it.
                 PictureBox8.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
             Dim MS As New MemoryStream()
             PictureBox8.Image.Save(MS, PictureBox8.Image.RawFormat)
@@ -895,9 +897,12 @@ Public Class Form5
             str = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             Dim SaveImage As New SqlCommand(str, cnn)
             SaveImage.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = B
-            cnn.Open()
-            SaveImage.ExecuteNonQuery()
-            cnn.Close()
+            Try
+                cnn.Open()
+                SaveImage.ExecuteNonQuery()
+            Finally
+                cnn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1250")
         End Try

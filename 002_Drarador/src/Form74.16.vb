@@ -55,6 +55,7 @@ Partial Public Class Form74
             ' kp is the last row index, so it is 0 only when exactly one hamzaph row matches; no
             ' match or several matches both fall back to the default picture file.
             Dim kp As Integer = dsphoto.Tables(0).Rows.Count - 1
+            Dim old_img As Image = PictureBox1.Image
             If kp = 0 Then
                 Dim ch As Byte() = dsphoto.Tables(0).Rows(kp)("photo")
                 Dim chstr As New IO.MemoryStream(ch)
@@ -62,6 +63,7 @@ Partial Public Class Form74
             Else
                 PictureBox1.Image = Image.FromFile(pp1 + "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
 
             ' The image is re-encoded in its own RawFormat, so the stored bytes are those of the
@@ -78,9 +80,12 @@ Partial Public Class Form74
             tcmd = New SqlCommand(tstring, tcon)
 
             tcmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = tbyte
-            tcon.Open()
-            tcmd.ExecuteNonQuery()
-            tcon.Close()
+            Try
+                tcon.Open()
+                tcmd.ExecuteNonQuery()
+            Finally
+                tcon.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1066")

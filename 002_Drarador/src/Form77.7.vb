@@ -17,6 +17,7 @@ Partial Public Class Form77
             data_set4 = New DataSet
             data_adapter4.Fill(data_set4)
             For x As Integer = 0 To data_set4.Tables(0).Rows.Count - 1
+                Dim old_img As Image = PictureBox1.Image
                 If x = 0 Then
 
 
@@ -31,6 +32,7 @@ Partial Public Class Form77
                     PictureBox1.Image = System.Drawing.Bitmap.FromFile(pp1 & "wph.jpg")
 
                 End If
+                If old_img IsNot Nothing Then old_img.Dispose()
             Next
 
 
@@ -57,9 +59,12 @@ Partial Public Class Form77
 
             End With
 
-            connection.Open()
-            command.ExecuteNonQuery()
-            connection.Close()
+            Try
+                connection.Open()
+                command.ExecuteNonQuery()
+            Finally
+                connection.Close()
+            End Try
         Catch ex As Exception
             ' Any failure, including in display, stops the insert and is shown to the user.
             MsgBox(ex.Message, vbExclamation, "DorroRio - A4073")

@@ -46,6 +46,7 @@ Partial Public Class Form8
             Dim cr1 As Integer = DS1.Tables(0).Rows.Count - 1
             ' cr1 is 0 only when exactly one row matched. Zero matches (cr1 = -1) and several
             ' matches (cr1 >= 1) both fall through to the file image.
+            Dim old_img As Image = PictureBox1.Image
             If cr1 = 0 Then
                 Dim imageData As Byte() = DirectCast(DS1.Tables(0).Rows(cr1)("photo"), Byte())
                 Dim str8 As MemoryStream = New MemoryStream(imageData)
@@ -55,6 +56,7 @@ Partial Public Class Form8
                 ' separator.
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
 
 
             Dim str As MemoryStream
@@ -77,9 +79,12 @@ Partial Public Class Form8
             cmd = New SqlCommand(inslog, myconn)
 
             cmd.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = ss
-            myconn.Open()
-            cmd.ExecuteNonQuery()
-            myconn.Close()
+            Try
+                myconn.Open()
+                cmd.ExecuteNonQuery()
+            Finally
+                myconn.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1064")

@@ -115,6 +115,7 @@ Partial Public Class Form80
             kk4 = data_set4.Tables(0).Rows.Count - 1
             ' A stored picture is used only when exactly one row matches; otherwise wph.jpg under
             ' pp1 is loaded.
+            Dim old_img As Image = Me.PictureBox1.Image
             If kk4 = 0 Then
                 Dim ph As Byte()
 
@@ -125,6 +126,7 @@ Partial Public Class Form80
             Else
                 PictureBox1.Image = System.Drawing.Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             Dim ms As New System.IO.MemoryStream()
             ' The image is re-encoded in its own format before it is stored.
             PictureBox1.Image.Save(ms, PictureBox1.Image.RawFormat)
@@ -136,9 +138,12 @@ Partial Public Class Form80
             myExecuteQuery = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
             myCommand = New SqlCommand(myExecuteQuery, Adccnn)
             myCommand.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = imagedata
-            Adccnn.Open()
-            myCommand.ExecuteNonQuery()
-            Adccnn.Close()
+            Try
+                Adccnn.Open()
+                myCommand.ExecuteNonQuery()
+            Finally
+                Adccnn.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, title:="DorroRio - A4330")
         End Try

@@ -504,6 +504,7 @@ Public Class Form93
             kk3 = (data_set31.Tables(0).Rows.Count) - 1 ' تحديد عدد سجلات المصفوفة
             ' Exactly one stored picture for this report title is used. With none or several, the
             ' code falls back to wph.jpg under pp1.
+            Dim old_img As Image = PictureBox1.Image
             If kk3 = 0 Then
                 ' تحميل جدول الصور في حال وجدت الصورة لتحميلها
                 Dim binPic11 As Byte() = CType(data_set31.Tables(0).Rows(kk3)("photo"), Byte())
@@ -516,6 +517,7 @@ Public Class Form93
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
 
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             ' حفظ الصورة في جدول البيات النهائي لاستدعائها أثناء الطباعة
             Dim ms As New IO.MemoryStream()
             ' RawFormat keeps the encoding the image was loaded with, whether from the table or
@@ -528,9 +530,12 @@ Public Class Form93
             Dim t_strHap1 As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)" ' '-- ادخال بيانات
             Dim myCommand As New SqlCommand(t_strHap1, oCSUD)
             myCommand.Parameters.Add(New SqlParameter("@Photo", SqlDbType.Image)).Value = picture
-            oCSUD.Open()
-            myCommand.ExecuteNonQuery()
-            oCSUD.Close()
+            Try
+                oCSUD.Open()
+                myCommand.ExecuteNonQuery()
+            Finally
+                oCSUD.Close()
+            End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - R1071")
         End Try

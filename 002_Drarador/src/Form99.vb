@@ -1104,6 +1104,7 @@ e:
             Dim cr1 As Integer = (x1.Tables(0).Rows.Count - 1)
             ' Only exactly one stored image for the report title is used; zero or several fall
             ' back to wph.jpg in the pp1 folder.
+            Dim old_img As Image = PictureBox1.Image
             If cr1 = 0 Then
                 Dim b_array1() As Byte = x1.Tables(0).Rows(cr1)("photo")
                 Dim memory_stream1 As New IO.MemoryStream(b_array1)
@@ -1112,6 +1113,7 @@ e:
 
                 PictureBox1.Image = Image.FromFile(pp1 & "wph.jpg")
             End If
+            If old_img IsNot Nothing Then old_img.Dispose()
             Dim mstream1 As New System.IO.MemoryStream()
             ' The image is re-encoded in its own format and stored as the single row of hamzaphp,
             ' which delet_hamzaphp has just emptied.
@@ -1124,9 +1126,12 @@ e:
 
             cmd1 = New SqlClient.SqlCommand(sSQL1, cn1)
             cmd1.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image)).Value = arrImage1
-            cn1.Open()
-            cmd1.ExecuteNonQuery()
-            cn1.Close()
+            Try
+                cn1.Open()
+                cmd1.ExecuteNonQuery()
+            Finally
+                cn1.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, 48, "DorroRio - R1072")
