@@ -432,6 +432,41 @@ Public Class FormEventsATests
         Assert.False(f.GroupBox10.Visible)
     End Sub
 
+    ' An amount typed in the template's expenses grid (DataGrid2) counts in the grand total as soon as the cursor moves on.
+    <Fact>
+    Public Sub Form56_DataGrid2_AmountCountsInTheTotalAtOnce()
+        Dim f = Show(Of Form56)()
+        Dim lines = DirectCast(f.DataGrid2.DataSource, DataTable)
+        lines.Rows.Add(lines.NewRow())
+        f.DataGrid2.Item(0, 0) = 25
+        f.DataGrid2.CurrentCell = New DataGridCell(0, 1)
+        Application.DoEvents()
+        Assert.Equal("25", f.Label114.Text)
+    End Sub
+
+    ' Three orders are added and the middle one deleted; moving on (Label65) from the first shows the third.
+    <Fact>
+    Public Sub Form56_Label65_PassesOverADeletedOrder()
+        Dim last = Rows("select * from billx where rname <> @p0", "").Select(Function(r) CInt(Val(r("rnumber")))).DefaultIfEmpty(0).Max()
+        Dim f = Show(Of Form56)()
+        f.TextBox18.Text = "نموذج الأوامر"
+        f.Label132.Text = CStr(last + 1)
+        For n = 1 To 3
+            If n > 1 Then ClickOn(f, "Label140")
+            f.TextBox6.Text = "order " & n
+            f.RadioButton2.Checked = True
+            ClickOn(f, "Label63")
+            ClickOn(f, "Label95")
+        Next
+        f.Label132.Text = CStr(last + 2)
+        ClickOn(f, "Label62")
+        ClickOn(f, "Label95")
+        f.Label132.Text = CStr(last + 1)
+        ClickOn(f, "Label65")
+        Assert.Equal(CStr(last + 3), f.Label132.Text)
+        Assert.Equal("order 3", f.TextBox6.Text)
+    End Sub
+
     ' Opened from its menu with no document number, the instalment receipt's Load starts a new receipt in the box.
     <Fact>
     Public Sub Form90_Load_StartsANewInstalmentReceipt()

@@ -26,6 +26,31 @@ Public Class LayoutTests
                     End Sub)
     End Sub
 
+    ' File > Open database file (Form57), import invoices (RadioButton27) taken from the company itself: each line keeps
+    ' its taa21 (it took taa11's value).
+    <Fact>
+    Public Sub ImportedImportInvoicesKeepTheirColumns()
+        Dim f = program.MainForm()
+        AddRow("drarador006", "taa01=B76 import", "taa11=B76 eleven", "taa21=B76 twenty-one")
+        Assert.Equal(2, ImportFromItself(f, Sub(import) import.RadioButton27.Checked = True).Count)
+        Assert.Equal({"B76 twenty-one"}, Rows("select * from drarador006 where taa01 = 'B76 import'").Select(Function(r) CStr(r("taa21"))).ToArray())
+    End Sub
+
+    ' Manufacturing invoices (RadioButton32) of a date range that holds none leave the company's own (bill9) in place.
+    <Fact>
+    Public Sub AnEmptyImportOfManufacturingInvoicesKeepsTheOldOnes()
+        Dim f = program.MainForm()
+        AddRow("bill9", "bill901=B76 made", "bill908=" & Format(Today, "yyyy/MM/dd"))
+        Dim texts = ImportFromItself(f, Sub(import)
+                                            import.RadioButton32.Checked = True
+                                            import.RadioButton19.Checked = True
+                                            import.DateTimePicker1.Value = New Date(1990, 1, 1)
+                                            import.DateTimePicker2.Value = New Date(1990, 1, 2)
+                                        End Sub)
+        Assert.Equal(2, texts.Count)
+        Assert.Single(Rows("select * from bill9 where bill901 = 'B76 made'"))
+    End Sub
+
     ' Help > support (Form152) > support report (Form168): a new report with a technician (an employee of the service
     ' technician kind) is saved to drarador34.
     <Fact>
@@ -219,6 +244,21 @@ Public Class LayoutTests
                     End Sub)
     End Sub
 
+    ' Stores > price list (Form43): an item's name typed in the item box (TextBox3), none picked from its list, lists
+    ' that item alone.
+    <Fact>
+    Public Sub ThePriceListListsTheItemTypedInTheItemBox()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim list = CType(Opened("Form43", Sub() ProgramFixture.ClickMenu(f, "ButtonItem85")), Form43)
+                        list.RadioButton2.Checked = True
+                        list.TextBox3.Text = "B22 قلم"
+                        list.ToolStripButton1.PerformClick()
+                        Dim listed = list.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Column54").Value)).Where(Function(v) v <> "")
+                        Assert.Equal({"2211"}, listed.ToArray())
+                    End Sub)
+    End Sub
+
     ' Stores > item stocktaking (Form39): the run label runs the count, for all items and stores with no filter.
     <Fact>
     Public Sub TheStockCountRuns()
@@ -313,6 +353,36 @@ Public Class LayoutTests
             cmd.ExecuteNonQuery()
         End Using
     End Sub
+
+    ' One row of the table: the columns given as "name=value", the others empty.
+    Private Shared Sub AddRow(table As String, ParamArray values() As String)
+        Dim cols = Columns(table)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("insert into " & table & " (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "@" & c)) & ")", cn)
+            For Each c In cols
+                Dim v = values.FirstOrDefault(Function(x) x.StartsWith(c & "="))
+                cmd.Parameters.AddWithValue("@" & c, If(v Is Nothing, "", v.Substring(c.Length + 1)))
+            Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' File > Open database file (Form57): the company's own file picked as the source, the option set, ButtonX1 clicked
+    ' and its question answered Yes. The texts of the message boxes shown: the question and the import's end when
+    ' nothing failed.
+    Private Shared Function ImportFromItself(f As Form1, choose As Action(Of Form57)) As List(Of String)
+        Dim texts As New List(Of String)
+        WithScreens(Sub(boxes)
+                        Dim import = CType(Opened("Form57", Sub() ProgramFixture.ClickMenu(f, "ButtonItem125")), Form57)
+                        import.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = ProgramFixture.Company).Selected = True
+                        Application.DoEvents()
+                        choose(import)
+                        boxes.Reply = DialogResult.Yes
+                        ProgramFixture.Click(import, "ButtonX1")
+                        texts.AddRange(boxes.Texts)
+                    End Sub)
+        Return texts
+    End Function
 
     Private Shared Function Columns(table As String) As List(Of String)
         Dim ds As New DataSet

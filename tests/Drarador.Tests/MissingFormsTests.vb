@@ -228,6 +228,24 @@ Public Class MissingFormsTests
         End Using
     End Sub
 
+    ' Currencies definition (Form52): a currency picked in the list, then New, and another currency saved: the new one
+    ' keeps no subunit names of the one picked.
+    <Fact>
+    Public Sub ANewCurrencyTakesNoSubunitsOfTheOnePicked()
+        Dim f = Company()
+        Using boxes As New MessageBoxes
+            Dim currencies = CType(Opened("Form52", Sub() ProgramFixture.ClickMenu(f, "ButtonItem95")), Form52)
+            currencies.TextBox1.Text = "ريال ب76" : currencies.TextBox2.Text = "1" : currencies.TextBox5.Text = "هللة" : currencies.TextBox4.Text = "Halala"
+            currencies.ToolStripButton2.PerformClick()
+            currencies.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "ريال ب76").Selected = True
+            currencies.ToolStripButton1.PerformClick()
+            currencies.TextBox1.Text = "يورو ب76" : currencies.TextBox2.Text = "2"
+            currencies.ToolStripButton2.PerformClick()
+            currencies.Close()
+        End Using
+        Assert.Equal("", CStr(Rows("select * from currency where cname = @p", "يورو ب76").Single()("curr1")))
+    End Sub
+
     ' A report of the menus runs its query from its caller with no error.
     <Theory>
     <InlineData("ButtonItem0608", "Form41")>

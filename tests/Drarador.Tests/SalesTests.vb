@@ -418,6 +418,44 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' Point of sale (Form67), VAT added on top (bas653 "1", bas191 "2"): a scale price label (bas574 "2": the 7-character
+    ' code, then the price) scanned after an item with another VAT rate takes its own item's rate, not the first item's.
+    <Fact>
+    Public Sub APointOfSalePriceLabelAfterAnotherItemTakesItsOwnVatRate()
+        If Rows("select * from treetable1 where mnumber = 'B23V701'").Count = 0 Then
+            Dim card = Open("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202"))
+            Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+            Application.DoEvents()
+            Tool(card, "ToolStripButton6").PerformClick()
+            Ctl(Of TextBox)(card, "TextBox19").Text = "B23V701" : Ctl(Of TextBox)(card, "TextBox18").Text = "دفتر ب23"
+            Ctl(Of TextBox)(card, "TextBox6").Text = "10"
+            For Each vat In {"TextBox38", "TextBox43", "TextBox54", "TextBox55"}
+                Ctl(Of TextBox)(card, vat).Text = "7"
+            Next
+            Ctl(Of CheckBox)(card, "CheckBox7").Checked = True
+            Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+            Tool(card, "ToolStripButton7").PerformClick()
+            card.Close()
+        End If
+        Dim own = Val(Rows("select * from treetable1 where mnumber = 'B23S'").First()("trem70"))
+        Assert.NotEqual(7, own)
+        Dim was = {reselbox, bas191, bas574}
+        bas653 = "1" : bas191 = "2" : bas574 = "2" : bas652 = "67"
+        reselbox = CStr(Rows("select * from drarador026").First()("taa01"))
+        Try
+            Dim pos = CType(Open("Form67", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401")), Form67)
+            pos.Add_new_item("B23S")
+            pos.Add_new_item("B23V701" & "01234" & "5")
+            Dim g = pos.DataGridView1
+            Assert.Equal(own, Val(g.Rows(0).Cells("Column16").Value))
+            Assert.Equal("B23V701", CStr(g.Rows(1).Cells("Column1").Value))
+            Assert.Equal(12.34, Val(g.Rows(1).Cells("Column7").Value), 2)
+            Assert.Equal(7.0, Val(g.Rows(1).Cells("Column16").Value))
+        Finally
+            reselbox = was(0) : bas191 = was(1) : bas574 = was(2)
+        End Try
+    End Sub
+
     ' The point of sale (Form37, bas652 "37") opened from its menu, the first branch its default (reselbox).
     Private Function PointOfSale() As Form37
         bas652 = "37" : reselbox = CStr(Rows("select * from drarador026").First()("taa01"))

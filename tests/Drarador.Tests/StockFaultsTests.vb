@@ -184,6 +184,28 @@ Public Class StockFaultsTests
         Assert.Equal(4.0, Val(CStr(balance)))
     End Sub
 
+    ' Stores > item stocktaking (Form39) in units (RadioButton13, CheckBox2): 6 pieces of an item of 6 pieces a box and
+    ' 12 a carton are counted as one box (a quantity equal to a unit size matched no branch and showed 0 pieces).
+    <Fact>
+    Public Sub TheStockCountInUnitsCountsAWholeBox()
+        Dim f = Company()
+        Bought(f, "I76U1", "علبة ب76", 6, Nothing)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update treetable1 set unite1 = N'قطعة', unite2 = N'علبة', sub1 = '6', unite3 = N'كرتونة', sub2 = '12' where mnumber = 'I76U1'", cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim amo As String = Nothing
+        WithScreens(Sub(boxes)
+                        Dim count = CType(Opened("Form39", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0601")), Form39)
+                        count.RadioButton14.Checked = False : count.RadioButton13.Checked = True : count.CheckBox2.Checked = True
+                        Raise(count.Label3, "OnClick", EventArgs.Empty)
+                        Dim ds As New DataSet
+                        Call New SqlDataAdapter("select * from inven where numb = 'I76U1'", CSQD).Fill(ds)
+                        amo = CStr(ds.Tables(0).Rows.Cast(Of DataRow)().Single()("amo"))
+                    End Sub)
+        Assert.Equal("1-علبة", amo)
+    End Sub
+
     ' Invoices > material transfer (Form66): the transfer's out and in rows keep their quantities when
     ' Stores > item movement (Form35) recalculates the item (update_mat).
     <Fact>
@@ -213,6 +235,34 @@ Public Class StockFaultsTests
                         r.ToolStripButton1.PerformClick()
                     End Sub)
         Assert.Equal(2.0, Val(CStr(Moves(item).Single(Function(r) CStr(r("bkind")) = "مناقلة إخراج")("a_out"))))
+        Assert.Equal(2.0, Val(CStr(Moves(item).Single(Function(r) CStr(r("bkind")) = "مناقلة إدخال")("a_in"))))
+    End Sub
+
+    ' Invoices > material transfer (Form66) in a company with no item groups (treetable1 mchek 3), as a new
+    ' company starts: the transfer typed after New is saved (New stopped before add mode and Save wrote nothing).
+    <Fact>
+    Public Sub ATransferIsSavedInACompanyWithoutItemGroups()
+        Dim f = Company()
+        Dim item = Bought(f, "I42T2", "قلم ب42", 5, "آجل")
+        Dim stores = {CStr(Rows("select * from stores1 order by serial").First()("sname")), "I42 مستودع"}
+        If Rows("select * from stores1 where sname = 'I42 مستودع'").Count = 0 Then Call New Form62().insert_record1("stores1", "42", stores(1), "", "0", "I42 store", "", "")
+        Dim run = Sub(sql As String)
+                      Using c As New SqlConnection(CSUD), cmd As New SqlCommand(sql, c)
+                          c.Open() : cmd.ExecuteNonQuery()
+                      End Using
+                  End Sub
+        run("update treetable1 set mchek = '-3' where mchek = '3'")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim t = CType(Opened("Form66", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0407")), Form66)
+                            t.ToolStripButton1.PerformClick()
+                            Edit(t.DataGridView1, "Column1", "I42T2") : Edit(t.DataGridView1, "Column3", "2") : Edit(t.DataGridView1, "Column11", stores(0))
+                            t.ComboBox2.Text = stores(1)
+                            t.ToolStripButton2.PerformClick()
+                        End Sub)
+        Finally
+            run("update treetable1 set mchek = '3' where mchek = '-3'")
+        End Try
         Assert.Equal(2.0, Val(CStr(Moves(item).Single(Function(r) CStr(r("bkind")) = "مناقلة إدخال")("a_in"))))
     End Sub
 
@@ -330,6 +380,66 @@ Public Class StockFaultsTests
                     End Sub)
         Assert.Single(Rows("select * from treetable1 where mnumber = 'I71D1'"))
         Assert.Empty(Rows("select * from libraa21").Where(Function(r) r.ItemArray.Contains("I71D1") AndAlso r.ItemArray.Contains("حذف")).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
+    ' Directories > Items directory (Form62) and Stores > Items directory (tree) (Form231): a new item's sub-barcode
+    ' that is another item's code is refused with its notice and not added to the sub-barcodes grid.
+    <Fact>
+    Public Sub AnotherItemsCodeIsNotAddedAsASubBarcode()
+        Dim f = Company()
+        Item(f, "I76S1", "مسطرة ب76", Account(f, "7601", "بضاعة ب76"))
+        Dim ctl = Function(c As Form, name As String) c.Controls.Find(name, True)(0)
+        For Each s In {({"Form62", "ButtonItem0202", "ToolStripButton6"}), ({"Form231", "ButtonItem119", "ToolStripButton1"})}
+            WithScreens(Sub(boxes)
+                            Dim c = Opened(s(0), Sub() ProgramFixture.ClickMenu(f, s(1)))
+                            CType(ctl(c, "TabControl1"), TabControl).SelectedTab = CType(ctl(c, "TabPage3"), TabPage)
+                            Application.DoEvents()
+                            CType(c.GetType().GetProperty(s(2), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(c), ToolStripItem).PerformClick()
+                            boxes.Texts.Clear()
+                            ctl(c, "TextBox36").Text = "I76S1"
+                            Raise(ctl(c, "TextBox36"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                            Assert.Contains(boxes.Texts, Function(t) t.Contains("هذا الرمز مستخدم"))
+                            Assert.DoesNotContain(CType(ctl(c, "DataGridView5"), DataGridView).Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells(0).Value) = "I76S1")
+                        End Sub)
+        Next
+    End Sub
+
+    ' Directories > Items directory (Form62): an item bought in its first unit, whose first and second units are then
+    ' swapped on its card, keeps the purchase in its unit's new name (the second unit's rename moved it back).
+    <Fact>
+    Public Sub SwappedUnitsKeepTheBoughtRowInItsUnit()
+        Dim f = Company()
+        Dim acc = Account(f, "7602", "بضاعة ج76")
+        WithScreens(Sub()
+                        Dim c = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        Dim u = CType(Opened("Form194", Sub() c.ToolStripMenuItem7.PerformClick()), Form194)
+                        For Each n In {({"قطعة", "Piece"}), ({"علبة", "Box"})}
+                            If Rows("select * from unites where uname = '" & n(0) & "'").Count = 0 Then
+                                u.ToolStripButton1.PerformClick()
+                                u.TextBox1.Text = n(0) : u.TextBox2.Text = n(1)
+                                u.ToolStripButton2.PerformClick()
+                            End If
+                        Next
+                    End Sub)
+        WithScreens(Sub()
+                        Dim c = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        c.TabControl1.SelectedTab = c.TabPage3
+                        Application.DoEvents()
+                        c.ToolStripButton6.PerformClick()
+                        c.TextBox19.Text = "I76U2" : c.TextBox18.Text = "دفتر ج76" : c.ComboBox7.Text = acc
+                        c.ComboBox1.Text = "علبة" : c.ComboBox3.Text = "قطعة" : c.TextBox14.Text = "10"
+                        c.ToolStripButton7.PerformClick()
+                    End Sub)
+        Dim made = Bought(f, "I76U2", "دفتر ج76", 1, Nothing)
+        WithScreens(Sub()
+                        Dim c = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                        c.TextBox59.Text = "دفتر ج76"
+                        c.ListBox12.SelectedIndex = 0
+                        Raise(c.ListBox12, "OnDoubleClick", EventArgs.Empty)
+                        c.ComboBox1.Text = "قطعة" : c.ComboBox3.Text = "علبة"
+                        c.ToolStripButton7.PerformClick()
+                    End Sub)
+        Assert.Equal({"قطعة"}, Moves(made).Select(Function(r) CStr(r("unite"))))
     End Sub
 
     ' Stores > Items directory (tree) (Form231): an assembled item (kind 4) found by the search shows its own card,

@@ -299,6 +299,40 @@ Public Class VoucherFaultsTests
         Assert.Equal("", Payment(f, Account("3510"), "B44 over"))
     End Sub
 
+    ' Vouchers > payment voucher (Form6): a line on an account with no allowance (3507) before a line over its
+    ' account's allowance (3510) still stops the voucher at the allowance box (GroupBox10), with nothing saved.
+    <Fact>
+    Public Sub APaymentOverTheAllowanceAfterALineWithNoAllowanceShowsTheAllowanceBox()
+        Dim f = Company()
+        If Rows("select * from treetable where anumber = '3510'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            t.ToolStripButton1.PerformClick()
+                            t.TextBox1.Text = "3510" : t.TextBox2.Text = "B44 3510" : t.ComboBox1.Text = "ميزانية"
+                            t.TextBox5.Text = "10" : t.RadioButton1.Checked = True
+                            t.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form6", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0304")), Form6)
+                        Raise(v.TextBox1, "OnLeave")
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "45")
+                        Edit(v.DataGrid1, 0, 1, Account("3507"))
+                        Edit(v.DataGrid1, 0, 2, "B76 free")
+                        Edit(v.DataGrid1, 1, 0, "45")
+                        Edit(v.DataGrid1, 1, 1, Account("3510"))
+                        Edit(v.DataGrid1, 1, 2, "B76 over")
+                        v.DataGrid1.CurrentCell = New DataGridCell(1, 0)
+                        Application.DoEvents()
+                        Click(v.Label21)
+                        v.Button8.PerformClick()
+                        Assert.True(v.GroupBox10.Visible AndAlso Rows("select * from bond3 where declaration = 'B76 over'").Count = 0,
+                                    String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Vouchers > receipt voucher (Form8): a new receipt ("جديد" pressed after a click into the lines) saved with no
     ' lines shows no message.
     <Fact>
