@@ -6,9 +6,6 @@ Imports System.Management
 Partial Public Class Form56
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly labelFontUnderline As New Font("Traditional Arabic", 11, FontStyle.Underline Or FontStyle.Bold)
-    Private ReadOnly labelFontBold As New Font("Traditional Arabic", 11, FontStyle.Bold)
-
     ''' <summary>
     ''' Closes the order panel and clears order_kind back to 0.
     ''' </summary>
@@ -19,12 +16,12 @@ Partial Public Class Form56
 
     Private Sub Label95_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label95.MouseMove
         Label98_MouseMove(sender, Nothing)
-        Label95.Font = labelFontUnderline
+        Label95.Font = tabFontU
     End Sub
 
     Private Sub Label96_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label96.MouseMove
         Label98_MouseMove(sender, Nothing)
-        Label96.Font = labelFontUnderline
+        Label96.Font = tabFontU
     End Sub
 
     ''' <summary>
@@ -32,8 +29,8 @@ Partial Public Class Form56
     ''' ends up underlined. The event arguments are not read, which is why callers pass Nothing.
     ''' </summary>
     Private Sub Label98_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Label98.MouseMove
-        Label95.Font = labelFontBold
-        Label96.Font = labelFontBold
+        Label95.Font = tabFont
+        Label96.Font = tabFont
     End Sub
 
     Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
