@@ -115,15 +115,11 @@ Partial Public Class Form57
                 Sppr(i5, kk20)
                 ProgressBar1.Value = ppr
                 ' A DBNull field is sent as an empty string. Unlike mklfaa, values are not trimmed.
-                insert_record12("strmov", StrOrEmpty(data_row20("strmov1")), StrOrEmpty(data_row20("strmov2")), StrOrEmpty(data_row20("strmov3")), StrOrEmpty(data_row20("strmov4")), StrOrEmpty(data_row20("strmov5")), StrOrEmpty(data_row20("strmov6")), StrOrEmpty(data_row20("strmov7")), StrOrEmpty(data_row20("strmov8")), StrOrEmpty(data_row20("strmov9")), StrOrEmpty(data_row20("strmov10")), StrOrEmpty(data_row20("strmov11")), StrOrEmpty(data_row20("strmov12")), StrOrEmpty(data_row20("strmov13")), StrOrEmpty(data_row20("strmov14")), StrOrEmpty(data_row20("strmov15")), StrOrEmpty(data_row20("strmov16")), StrOrEmpty(data_row20("strmov17")), StrOrEmpty(data_row20("strmov18")), StrOrEmpty(data_row20("strmov19")), StrOrEmpty(data_row20("strmov20")))
+                insert_record12("strmov", data_row20("strmov1").ToString, data_row20("strmov2").ToString, data_row20("strmov3").ToString, data_row20("strmov4").ToString, data_row20("strmov5").ToString, data_row20("strmov6").ToString, data_row20("strmov7").ToString, data_row20("strmov8").ToString, data_row20("strmov9").ToString, data_row20("strmov10").ToString, data_row20("strmov11").ToString, data_row20("strmov12").ToString, data_row20("strmov13").ToString, data_row20("strmov14").ToString, data_row20("strmov15").ToString, data_row20("strmov16").ToString, data_row20("strmov17").ToString, data_row20("strmov18").ToString, data_row20("strmov19").ToString, data_row20("strmov20").ToString)
             Next i5
             ProgressBar1.Value = 0
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2517")
         End Try
     End Sub
-    Private Function StrOrEmpty(ByVal v As Object) As String
-        If IsDBNull(v) Then Return String.Empty
-        Return CStr(v)
-    End Function
 End Class
