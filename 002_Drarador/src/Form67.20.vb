@@ -169,14 +169,14 @@ Partial Public Class Form67
             Dim FontHead3 As New System.Drawing.Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
 
             Dim Rightformat1112 As New StringFormat
-            Rightformat111.Alignment = StringAlignment.Far
+            Rightformat1112.Alignment = StringAlignment.Far
             graphicsObj.DrawString(str, FontHead3, Brushes.Black, New RectangleF(40, l, 19, 6), Rightformat1112)
 
             str = ":رقم الفاتورة"
             Dim FontHead4 As New System.Drawing.Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
 
             Dim Rightformat1113 As New StringFormat
-            Rightformat1111.Alignment = StringAlignment.Far
+            Rightformat1113.Alignment = StringAlignment.Far
             graphicsObj.DrawString(str, FontHead4, Brushes.Black, New RectangleF(54, l, 18, 6), Rightformat1113)
 
             l = l + 6
@@ -590,10 +590,10 @@ Partial Public Class Form67
                     If bas204 = "1" Then
 
                         If Val(data_row21("discount")) > 0 Then
-                            ' Whenever the item's discount is above zero, this border adds another
-                            ' 2 × i beyond lqty. The total, price, quantity and name cells use
-                            ' this taller form.
-                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w + lqty))
+                            ' Whenever the item's discount is above zero, this border spans three
+                            ' lines plus w, which already covers the discount lines. The total,
+                            ' price, quantity and name cells use this taller form.
+                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w))
                         Else
                             graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + w + lqty))
                         End If
@@ -655,7 +655,7 @@ Partial Public Class Form67
                     If bas204 = "1" Then
 
                         If Val(data_row21("discount")) > 0 Then
-                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w + lqty))
+                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w))
                         Else
                             graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + w + lqty))
                         End If
@@ -756,7 +756,7 @@ Partial Public Class Form67
                     j = bas210
                     If bas204 = "1" Then
                         If Val(data_row21("discount")) > 0 Then
-                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w + lqty))
+                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w))
                         Else
                             graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + w + lqty))
                         End If
@@ -808,7 +808,7 @@ Partial Public Class Form67
                     j = bas206
                     If bas204 = "1" Then
                         If Val(data_row21("discount")) > 0 Then
-                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w + lqty))
+                            graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + (i * 2) + w))
                         Else
                             graphicsObj.DrawRectangle(New Pen(Color.Black, CSng(bas239)), New Rectangle(n, l, j, i + w + lqty))
                         End If
@@ -832,10 +832,12 @@ Partial Public Class Form67
 
                         graphicsObj.DrawString("الافرادي", fontprint11, Brushes.Black, New RectangleF(n, l + (i * 2) + w, j, i + w), Leftformat1)
 
-                        ' l moves down here, in the middle of the row. Any column drawn after the
-                        ' name in this row, the code column, is placed from the moved l. The next
-                        ' row's start then adds i + w + lqty on top of this shift.
-                        l = l + (i * 2) + w
+                        ' When lqty does not already hold the two discount lines, they are added
+                        ' to it here, so the code column and the next row's start allow for them.
+                        If lqty = 0 Then
+                            lqty = i * 2
+                            lcounttt = lcounttt + lqty
+                        End If
 
                     End If
                     n = n + j
@@ -1181,7 +1183,7 @@ Partial Public Class Form67
                                 str = "% رسوم مبيعات التبغ " & bas619
 
                             ElseIf close_lan = "2" Then
-                                str = "VAT"
+                                str = "Tobacco Sales Fee % " & bas619
                             End If
 
                             vpr = vpl - vpr
