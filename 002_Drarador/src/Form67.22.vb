@@ -45,6 +45,7 @@ Partial Public Class Form67
                 End If
             End If
             Cursor = Cursors.WaitCursor
+            stop_on_error67 = True
 
 
             ' Rows are selected for this invoice number in the current branch with bill31 = "1".
@@ -54,9 +55,10 @@ Partial Public Class Form67
             data_adapter89.SelectCommand.Parameters.AddWithValue("@bill40", If(lod_branch_ar, ""))
             data_set89 = New DataSet
             data_adapter89.Fill(data_set89)
-            ' kk89 is the last row index, so it is -1 when the invoice has no rows, and the loop
-            ' below then runs no times.
+            ' kk89 is the last row index, so it is -1 when the invoice has no rows, and nothing
+            ' is deleted then.
             kk89 = data_set89.Tables(0).Rows.Count - 1
+            If kk89 < 0 Then Exit Sub
 
             Dim mop16, mop23, mop24, my_m_discount, my_m_center, my_opp_aco, my_kind, my_acc_m, mm1 As String
             ' The account fields are read once, from the last row returned.
@@ -281,6 +283,7 @@ Partial Public Class Form67
             delet_record90("bill2", "bnumber", Modify_num(now_number_bill67), "bill16", "i2", "bill31", "1", "bill40", data_row89.Item("bill40"))
 
             delet_record90("bill2", "bnumber", Modify_num(now_number_bill67), "bill16", "i18", "bill31", "1", "bill40", data_row89.Item("bill40"))
+            stop_on_error67 = False
 
 
             If close_lan = "1" Or close_lan = "3" Then
@@ -292,13 +295,16 @@ Partial Public Class Form67
             ' arguments.
             Label61_Click(sender, e)
         Catch ex As Exception
-            ' Errors from the select, from a bad sum6 value or from a missing field end the whole
-            ' deletion here; deletes already done stay done.
+            ' Errors from the select, from a failed delete, from a bad sum6 value or from a
+            ' missing field end the whole deletion here; deletes already done stay done.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2562")
         Finally
+            stop_on_error67 = False
             Cursor = Cursors.Default
         End Try
     End Sub
+
+    Private stop_on_error67 As Boolean
 
     Sub delet_record89(ByVal table_name As String, t1 As String, t2 As String, t3 As String, t4 As String)
 
@@ -332,11 +338,13 @@ Partial Public Class Form67
         mySqlCommend.Parameters.AddWithValue("@v6", If(t6, ""))
         mySqlCommend.Parameters.AddWithValue("@v8", If(t8, ""))
         ' Errors are caught here and shown, so a failed delete does not stop the caller; the
-        ' deletes that follow it still run, each on its own new connection.
+        ' deletes that follow it still run, each on its own new connection. While the invoice
+        ' deletion runs, the error is passed on to it instead.
         Try
             oCmd.Connection.Open()
             mySqlCommend.ExecuteNonQuery()
         Catch ex As Exception
+            If stop_on_error67 Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4853")
         Finally
             oCmd.Connection.Close()
@@ -345,6 +353,7 @@ Partial Public Class Form67
     Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles Button14.Click
         ' Removes the row that has focus, then calls tut and returns an empty, focused TextBox1
         ' for the next entry.
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         uu = DataGridView1.CurrentRow.Index
         DataGridView1.Rows.RemoveAt(uu)
         tut()
