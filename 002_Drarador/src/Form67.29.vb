@@ -57,6 +57,7 @@ Partial Public Class Form67
             If kk21 < 0 Then
                 Exit Sub
             End If
+            data_row21 = data_set21.Tables(0).Rows(0)
 
             ' The first band starts 1 mm from the top.
             Y = I1
