@@ -5,7 +5,7 @@ Partial Public Class Form67
         ' The full Label13 total goes to the first card only while the switch is on and the second
         ' card, third card and TextBox29 amounts are all zero.
         If SwitchButton1.Value = True Then
-            If Val(CDbl(TextBox25.Text.Trim)) = 0 And Val(CDbl(TextBox27.Text.Trim)) = 0 And Val(CDbl(TextBox29.Text.Trim)) = 0 Then
+            If Val(TextBox25.Text.Trim) = 0 And Val(TextBox27.Text.Trim) = 0 And Val(TextBox29.Text.Trim) = 0 Then
                 ' Writing TextBox22 raises TextBox22_TextChanged, which recomputes Label91 and
                 ' Label92.
                 TextBox22.Text = Val(CDbl(Label13.Text))
@@ -192,8 +192,8 @@ Partial Public Class Form67
                 ' When several rows share the code, the last one is used.
                 data_row3 = data_set3.Tables(0).Rows(kk3)
             End If
-            TextBox8.Text = ""
-            ListView1.Visible = False
+            TextBox11.Text = ""
+            ListView2.Visible = False
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5015")
         End Try
@@ -407,8 +407,8 @@ Partial Public Class Form67
             ' Label91 is the sum of the four amounts, and Label92 is that sum minus Label13. For
             ' example, 60 + 40 + 0 + 0 = 100 paid against 120 due gives -20. Val reads non-numeric
             ' text as 0.
-            Label91.Text = Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)
-            Label92.Text = Val(Label91.Text) - Val(Label13.Text)
+            Label91.Text = (Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)).ToString(System.Globalization.CultureInfo.InvariantCulture)
+            Label92.Text = (Val(Label91.Text) - Val(Label13.Text)).ToString(System.Globalization.CultureInfo.InvariantCulture)
             ' The totals are copied to TextBox5 and Label20 only while the switch is on.
             If SwitchButton1.Value = True Then
                 TextBox5.Text = Val(Label91.Text)
@@ -428,8 +428,8 @@ Partial Public Class Form67
             If ComboBox16.Text.Trim = "" Then TextBox25.Text = 0
             If ComboBox17.Text.Trim = "" Then TextBox27.Text = 0
             If ComboBox18.Text.Trim = "" Then TextBox29.Text = 0
-            Label91.Text = Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)
-            Label92.Text = Val(Label91.Text) - Val(Label13.Text)
+            Label91.Text = (Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)).ToString(System.Globalization.CultureInfo.InvariantCulture)
+            Label92.Text = (Val(Label91.Text) - Val(Label13.Text)).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If SwitchButton1.Value = True Then
                 TextBox5.Text = Val(Label91.Text)
                 Label20.Text = Val(Label92.Text)
