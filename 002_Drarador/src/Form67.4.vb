@@ -12,9 +12,9 @@ Partial Public Class Form67
 
             ' Val reads only the leading number and gives 0 for empty text, e.g. 10 + 5 + 0 + 2.5
             ' gives 17.5.
-            Label91.Text = Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)
+            Label91.Text = (Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)).ToString(System.Globalization.CultureInfo.InvariantCulture)
             ' With a base of 12 in Label13, 17.5 gives 5.5.
-            Label92.Text = Val(Label91.Text) - Val(Label13.Text)
+            Label92.Text = (Val(Label91.Text) - Val(Label13.Text)).ToString(System.Globalization.CultureInfo.InvariantCulture)
             ' The payment fields are written only while the switch is on. Otherwise they keep
             ' their earlier values.
             If SwitchButton1.Value = True Then
@@ -35,8 +35,8 @@ Partial Public Class Form67
             If ComboBox18.Text.Trim = "" Then TextBox29.Text = 0
 
 
-            Label91.Text = Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)
-            Label92.Text = Val(Label91.Text) - Val(Label13.Text)
+            Label91.Text = (Val(TextBox22.Text.Trim) + Val(TextBox25.Text.Trim) + Val(TextBox27.Text.Trim) + Val(TextBox29.Text.Trim)).ToString(System.Globalization.CultureInfo.InvariantCulture)
+            Label92.Text = (Val(Label91.Text) - Val(Label13.Text)).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If SwitchButton1.Value = True Then
                 TextBox5.Text = Val(Label91.Text)
                 Label20.Text = Val(Label92.Text)
