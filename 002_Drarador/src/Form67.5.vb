@@ -15,6 +15,7 @@ Partial Public Class Form67
     Inherits System.Windows.Forms.Form
 
     Private Sub Process2_Exited(sender As Object, e As System.EventArgs) Handles Process2.Exited
+        Dim saved67 As Boolean = False
         Try
             ' When demo1 is 1, c_dem("bill2") runs first. If tajw is then "d", GroupBox23 is shown
             ' and Label34, Label36 and both menu items are disabled. The method then returns
@@ -275,6 +276,7 @@ Partial Public Class Form67
                 ' from Label30 instead of the clock.
                 Saave()
                 Stattt = "S"
+                saved67 = True
 
 
                 ' With bas238 "1" the invoice prints straight to the configured printer. Otherwise
@@ -345,7 +347,7 @@ Partial Public Class Form67
 
                 ' bas650 "1" prints a second copy by the same rules, and shows PrintDialog1 a
                 ' second time when bas238 is not "1". With bas16 0 and bas585 not "2", this copy
-                ' always uses PrintDocument1, whatever bas653 holds.
+                ' picks PrintDocument11 or PrintDocument1 by bas653, as the first copy does.
                 If bas650 = "1" Then
                     If bas238 = "1" Then
 
@@ -360,10 +362,19 @@ Partial Public Class Form67
                                 End If
                             Else
                                 If bas575 <> "" Then
-                                    PrintDocument1.PrinterSettings.PrinterName = bas575
-                                    PrintDocument1.Print()
+                                    If bas653 = "1" Then
+                                        PrintDocument11.PrinterSettings.PrinterName = bas575
+                                        PrintDocument11.Print()
+                                    Else
+                                        PrintDocument1.PrinterSettings.PrinterName = bas575
+                                        PrintDocument1.Print()
+                                    End If
                                 Else
-                                    PrintDocument1.Print()
+                                    If bas653 = "1" Then
+                                        PrintDocument11.Print()
+                                    Else
+                                        PrintDocument1.Print()
+                                    End If
                                 End If
                             End If
                         Else
@@ -1066,6 +1077,7 @@ Partial Public Class Form67
                 ' bas137 "1" hands over to Label35_Click. Otherwise boi becomes "o" and old_orderz
                 ' takes orderz, so the next save of this invoice goes to Updatee instead of adding
                 ' it again.
+                saved67 = False
                 If bas137 = "1" Then
                     Label35_Click(sender, e)
                 Else
@@ -1094,8 +1106,14 @@ Partial Public Class Form67
 
 
         Catch ex As Exception
-            ' Every exception lands here and only shows its message. Steps already done stay done,
-            ' including Saave and any print jobs already sent.
+            ' Every exception lands here and shows its message. Steps already done stay done,
+            ' including Saave and any print jobs already sent; a new invoice Saave has stored is
+            ' kept as saved, so the next save edits it instead of adding it again.
+            If saved67 And boi = "n" Then
+                boi = "o"
+                old_orderz = orderz
+                Label34.Enabled = True
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3066")
         End Try
     End Sub
