@@ -652,12 +652,13 @@ Partial Public Class Form67
 
                 kk39 = data_set39.Tables(0).Rows.Count - 1
                 If kk39 >= 0 Then
+                    wer_hous = "trem34"
                     For y39 = 0 To kk39
                         data_row39 = data_set39.Tables(0).Rows(y39)
                         ' Stores are matched by name in snumber order. Positions 0 to 14 map to
                         ' columns trem41 to trem55, for example the third store maps to trem43. If
                         ' names repeat, the last match wins. A match at position 15 or later, or
-                        ' no match at all, leaves wer_hous with whatever value it already had.
+                        ' no match at all, leaves wer_hous as trem34.
                         If CStr(data_row39("sname")) = bas187 Then
                             If y39 = 0 Then
                                 wer_hous = "trem41"
