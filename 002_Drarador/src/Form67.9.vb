@@ -5,18 +5,26 @@ Partial Public Class Form67
 
     ''' <summary>
     ''' This also runs for clicks on the form itself. The cast fails for that sender and the method
-    ''' returns, but the panel has already been cleared.
+    ''' returns before the panel is cleared.
     ''' </summary>
     Public Sub ClickButton(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click
         Try
             Dim bbb As String
-            PanelEx2.Controls.Clear()
             Try
                 Dim ctl As Button = DirectCast(sender, Button)
                 b_name2 = ctl.Text
             Catch ex As Exception
                 Return
             End Try
+            For n As Integer = PanelEx2.Controls.Count - 1 To 0 Step -1
+                Dim oldCtl As Control = PanelEx2.Controls(n)
+                Dim oldFont As Font = oldCtl.Font
+                oldCtl.Dispose()
+                If oldFont IsNot PanelEx2.Font Then
+                    oldFont.Dispose()
+                End If
+            Next
+            PanelEx2.Controls.Clear()
             If b_name2 = "" Then
                 Exit Sub
             End If
@@ -55,7 +63,9 @@ Partial Public Class Form67
                     For dbr As Integer = 0 To kk6
                         button1(dbr) = New Button()
                     Next
-                    emp_X6 = pw6
+                    If PanelEx2.Controls.Count = 0 Then
+                        emp_X6 = pw6
+                    End If
 
                     For dbr As Integer = 0 To kk6
                         data_row6 = data_set6.Tables(0).Rows(dbr)
@@ -85,7 +95,7 @@ Partial Public Class Form67
                         End If
 
                         If emp_X6 >= bas152 Then
-                            If dbr = 0 Then
+                            If PanelEx2.Controls.Count = 0 Then
                                 row_b6 = 1
                                 yb6 = th6
                                 xb6 = th6
@@ -146,7 +156,6 @@ Partial Public Class Form67
 
     Public Sub ClickButton3(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click
         Try
-            PanelEx2.Controls.Clear()
 
             Dim bb_name As String
             Try
@@ -155,6 +164,7 @@ Partial Public Class Form67
             Catch ex As Exception
                 Return
             End Try
+            PanelEx2.Controls.Clear()
 
             ' b_name2 is set only by ClickButton, so this filter does nothing until a group has
             ' been opened.
@@ -203,7 +213,9 @@ Partial Public Class Form67
                         button1(dbr) = New Button()
                     Next
 
-                    emp_X6 = pw6
+                    If PanelEx2.Controls.Count = 0 Then
+                        emp_X6 = pw6
+                    End If
                     For dbr As Integer = 0 To kk6
                         data_row6 = data_set6.Tables(0).Rows(dbr)
                         button1(dbr).Width = bas152
@@ -223,7 +235,7 @@ Partial Public Class Form67
                         Dim tws As String = data_row6.Item("mname")
 
                         If emp_X6 >= bas152 Then
-                            If dbr = 0 Then
+                            If PanelEx2.Controls.Count = 0 Then
                                 row_b6 = 1
                                 yb6 = th6
                                 xb6 = th6
