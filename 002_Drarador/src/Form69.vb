@@ -419,12 +419,21 @@ Public Class Form69
 
                 mat_name = Label5.Text.Trim
                 userg = ListBox2.SelectedItem.ToString.Trim
+                query3 = "select * from hamzatt where hamza1 = @name and hamza15 = @user"
+                data_adapter3 = New SqlDataAdapter(query3, CSUD)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@name", mat_name)
+                data_adapter3.SelectCommand.Parameters.AddWithValue("@user", userg)
+                data_set3 = New DataSet
+                data_adapter3.Fill(data_set3)
+                kk3 = data_set3.Tables(0).Rows.Count - 1
+                If kk3 >= 0 Then
+                    lode_ser4 = data_set3.Tables(0).Rows(kk3)("serial")
+                End If
                 If mat_name = "فاتورة نقطة بيع" Then
                     update_record_hamzat("hamzatt", mat_name, TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, TextBox4.Text.Trim, userg)
                     Process1_Exited(sender, e)
                 Else
-                    ' No lookup happens here, so the target row is whatever lode_ser4 holds from
-                    ' the last list selection.
+                    ' The target row is the one that lode_ser4 holds after the lookup above.
                     update_record_hamzat2("hamzatt", mat_name, TextBox8.Text.Trim, TextBox7.Text.Trim, TextBox6.Text.Trim, TextBox11.Text.Trim, TextBox10.Text.Trim, TextBox9.Text.Trim, pi1, TextBox13.Text.Trim, TextBox12.Text.Trim, TextBox5.Text.Trim, TextBox14.Text.Trim, "", "", userg)
                     Process1_Exited(sender, e)
                 End If
@@ -556,8 +565,9 @@ Public Class Form69
                     End If
                 Else
                     ' In VB, comparing a String to Nothing with = is true for both Nothing and "".
-                    ' An empty path therefore skips this insert as well.
-                    If Not t1 = Nothing Then
+                    ' An empty path therefore skips this insert as well, and so does an empty
+                    ' PictureBox2.
+                    If Not t1 = Nothing AndAlso Not PictureBox2.Image Is Nothing Then
                         Dim conn As SqlConnection = Nothing
                         Dim oStream As New MemoryStream
                         If Not PictureBox2.Image Is Nothing Then
@@ -620,9 +630,9 @@ Public Class Form69
                             Dim conn As SqlConnection = Nothing
                             Dim oStream As New MemoryStream
                             If PictureBox1.Image Is Nothing Then
-                                ' Exit Sub leaves pr_photo completely, so the hamzaph1 section
-                                ' below is also skipped in this case.
-                                Exit Sub
+                                ' Exit Try skips the insert below, and the hamzaph1 section
+                                ' still runs in this case.
+                                Exit Try
                             Else
                                 PictureBox1.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
                             End If
@@ -675,12 +685,11 @@ Public Class Form69
                         MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5184")
                     End Try
 
-                Else
+                ElseIf Not PictureBox3.Image Is Nothing Then
                     Try
                         Dim conn As SqlConnection = Nothing
                         Dim oStream As New MemoryStream
-                        ' When PictureBox3 is empty, a row is still inserted, and its photo is a
-                        ' buffer with no image data.
+                        ' When PictureBox3 is empty, no row is inserted.
                         If Not PictureBox3.Image Is Nothing Then
                             PictureBox3.Image.Save(oStream, System.Drawing.Imaging.ImageFormat.Png)
                         End If
@@ -814,6 +823,23 @@ Public Class Form69
                 pi1 = System.Reflection.Assembly.GetExecutingAssembly().Location
                 pi1 = pi1.Substring(0, pi1.Length - 14)
                 pi1 = pi1 & "wph.jpg"
+            End If
+            query4 = "select * from hamzaph1 where txt = @txt"
+            data_adapter4 = New SqlDataAdapter(query4, CSUD)
+            data_adapter4.SelectCommand.Parameters.AddWithValue("@txt", mat_name)
+            data_set4 = New DataSet
+            data_adapter4.Fill(data_set4)
+            kk4 = data_set4.Tables(0).Rows.Count - 1
+            If kk4 = 0 Then
+                Try
+                    Dim data2() As Byte = CType(data_set4.Tables(0).Rows(kk4)("photo"), Byte())
+                    Dim stream2 As New MemoryStream(data2)
+                    PictureBox3.Image = Image.FromStream(stream2)
+                Catch ex As Exception
+                    PictureBox3.Image = Nothing
+                End Try
+            Else
+                PictureBox3.Image = Nothing
             End If
             Panel2.Visible = True
             Panel2.BringToFront()
@@ -1061,6 +1087,7 @@ Public Class Form69
                         Dim stream As New MemoryStream(data1)
                         PictureBox3.Image = Image.FromStream(stream)
                     Catch ex As Exception
+                        PictureBox3.Image = Nothing
                     End Try
                 Else
                     PictureBox3.Image = Nothing
@@ -1100,9 +1127,9 @@ Public Class Form69
         Dim stSQLCmd As String
 
         ' The row is chosen only by lode_ser4, which holds the serial read by the last ListBox1 or
-        ' ListBox4 load or by the lookup in ToolStripButton1. The caller must set it for the same
-        ' report name and user first, or another row gets these texts. Only hamza1 to hamza5 and
-        ' hamza15 are written.
+        ' ListBox4 load or by the lookup in ToolStripButton1 or ToolStripButton2. The caller must
+        ' set it for the same report name and user first, or another row gets these texts. Only
+        ' hamza1 to hamza5 and hamza15 are written.
         stSQLCmd = "update " & table_name & " set hamza1 = '" & Replace(t1, "'", "''") & "',hamza2 = '" & Replace(t2, "'", "''") & "',hamza3 = '" & Replace(t3, "'", "''") & "',hamza4 = '" & Replace(t4, "'", "''") & "',hamza5 = '" & Replace(t5, "'", "''") & "',hamza15 = '" & Replace(t15, "'", "''") & "' where serial = '" & lode_ser4 & "'"
 
         Dim oSQLCmd As SqlCommand = New SqlCommand(stSQLCmd, oCmd.Connection)
