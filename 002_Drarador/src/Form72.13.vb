@@ -207,7 +207,7 @@ Partial Public Class Form72
                     Case "0"
                         data_row = data_set.Tables(0).Rows(i)
                         TextBox216.Text = data_row.Item("acom")
-                        paybox = data_row.Item("acom")
+                        bas37 = data_row.Item("acom")
                         ListBox9.Visible = False
                     Case Is > "0"
                         For j As Integer = "0" To i
