@@ -192,9 +192,11 @@ Partial Public Class Form72
                 ' keystroke replaces it, and m_rebuy keeps its earlier value.
                 If cou3 < 0 Then
                     ListBox25.Visible = False
-                    TextBox19.Select()
-                    TextBox19.Focus()
-                    TextBox19.SelectAll()
+                    Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(Sub()
+                                                                             TextBox19.Select()
+                                                                             TextBox19.Focus()
+                                                                             TextBox19.SelectAll()
+                                                                         End Sub))
                 ElseIf cou3 = "0" Then
                     data_row = dateset2.Tables(0).Rows(cou3)
                     ' Writing the text fires TextChanged, which refills and shows the list with
