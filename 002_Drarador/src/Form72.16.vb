@@ -419,9 +419,9 @@ Partial Public Class Form72
             Else
             End If
 
-            ' Here only aend = '3', cchek = '0' rows are matched, so bas410 only ever gets such an
-            ' acom.
-            query = "select * from treetable where acom like '%' + @s_text + '%' AND aend = '3' AND cchek = '0' order by aname asc"
+            ' Here aend = '3' or aend = '2' rows with cchek = '0' are matched, so bas410 only ever
+            ' gets such an acom.
+            query = "select * from treetable where acom like '%' + @s_text + '%' AND aend = '3' AND cchek = '0' or acom like '%' + @s_text + '%' AND aend = '2' AND cchek = '0' order by aname asc"
             data_adapter = New SqlDataAdapter(query, CSUD)
             data_adapter.SelectCommand.Parameters.AddWithValue("@s_text", s_text)
             data_set = New DataSet()
