@@ -90,7 +90,7 @@ Partial Public Class Form72
     End Sub
     Private Sub RadioButton109_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton109.CheckedChanged
         If RadioButton110.Checked = True Then
-            bas633 = "4"
+            bas633 = "3"
         ElseIf RadioButton109.Checked = True Then
             bas633 = "0"
         ElseIf RadioButton108.Checked = True Then
