@@ -60,7 +60,7 @@ Partial Public Class Form72
 
     Private Sub RadioButton97_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton97.CheckedChanged
         If RadioButton98.Checked = True Then
-            bas549 = "4"
+            bas549 = "3"
         ElseIf RadioButton97.Checked = True Then
             bas549 = "0"
 
