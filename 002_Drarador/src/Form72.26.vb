@@ -491,9 +491,9 @@ Partial Class Form72
             If bas257 = "0" Then
                 If CheckBox162.Checked = False And CheckBox157.Checked = False Then
                     CheckBox162.Checked = True
-                    ' This runs after CheckBox162 is checked, so bas257 ends as "0" whatever 162's
+                    ' This runs after CheckBox162 is checked, so bas257 ends as "1" whatever 162's
                     ' own handler stored.
-                    bas257 = "0"
+                    bas257 = "1"
                 ElseIf CheckBox162.Checked = False And CheckBox157.Checked = True Then
                     bas257 = "1"
                     CheckBox162.Checked = True
