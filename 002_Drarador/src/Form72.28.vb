@@ -736,8 +736,8 @@ Partial Public Class Form72
                 data_row1 = data_set1.Tables(0).Rows(i)
                 ListBox19.Items.Add(data_row1("acom"))
             Next i
-            ListBox4.Visible = True
-            ListBox4.BringToFront()
+            ListBox19.Visible = True
+            ListBox19.BringToFront()
 
             ListBox19.Select()
             ListBox19.Focus()
@@ -766,7 +766,9 @@ Partial Public Class Form72
                 ' when Image.FromFile throws. Pr_photo runs only after a successful load.
                 pi1 = pic
                 ' Image.FromFile keeps the file open for as long as the loaded image exists.
+                Dim oldImg As Image = PictureBox1.Image
                 PictureBox1.Image = Image.FromFile(OpenFileDialog3.FileName)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 Pr_photo(pi1, "POS")
             End If
         Catch ex As Exception
@@ -783,7 +785,9 @@ Partial Public Class Form72
             If OpenFileDialog3.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim pic As String = OpenFileDialog3.FileName
                 pi1 = pic
+                Dim oldImg As Image = PictureBox1.Image
                 PictureBox1.Image = Image.FromFile(OpenFileDialog3.FileName)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 Pr_photo(pi1, "POS")
             End If
         Catch ex As Exception
