@@ -50,9 +50,12 @@ Partial Public Class Form72
                             SqlParam1 = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                             cmd.Parameters.Add(SqlParam1)
                     End Select
-                    sqlconnection1.Open()
-                    cmd.ExecuteNonQuery()
-                    sqlconnection1.Close()
+                    Try
+                        sqlconnection1.Open()
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        sqlconnection1.Close()
+                    End Try
                 End If
             Else
                 ' Insert branch. The same empty-path rule applies, so a missing image never
@@ -78,9 +81,12 @@ Partial Public Class Form72
                             SqlParam1 = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                             cmd.Parameters.Add(SqlParam1)
                     End Select
-                    sqlconnection1.Open()
-                    cmd.ExecuteNonQuery()
-                    sqlconnection1.Close()
+                    Try
+                        sqlconnection1.Open()
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        sqlconnection1.Close()
+                    End Try
                 End If
             End If
         Catch ex As Exception
