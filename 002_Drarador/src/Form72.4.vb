@@ -414,7 +414,7 @@ Partial Public Class Form72
                 bas208 = data_row2("bas208")
                 bas209 = data_row2("bas209")
                 bas210 = data_row2("bas210")
-                bas211 = data_row2("bas212")
+                bas211 = data_row2("bas211")
                 bas212 = data_row2("bas212")
                 bas213 = data_row2("bas213")
                 bas214 = data_row2("bas214")
