@@ -163,7 +163,7 @@ Partial Public Class Form72
                 ' on CheckBox234, a 150-wide checkbox gets Left 370 and ends at 520.
                 CheckBox48.Left = CheckBox234.Left + CheckBox234.Width - CheckBox48.Width
             Else
-                bas652 = "67" Or bas652 = ""
+                If bas652 = "" Then bas652 = "67"
                 SwitchButton1.Value = False
                 DataGridView7.Visible = False
                 Label274.Visible = False
@@ -287,14 +287,14 @@ Partial Public Class Form72
                 data_set13 = New DataSet
                 data_adapter13.Fill(data_set13)
                 kk13 = data_set13.Tables(0).Rows.Count - 1
-                ' kk13 = 0 means exactly one flagged row. With none or several, ComboBox1 gets no
-                ' extra entry.
+                ' kk13 = 0 means exactly one flagged row. With none or several, ComboBox1 is left
+                ' without a selection.
                 If kk13 = 0 Then
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     If close_lan = "1" Or close_lan = "3" Then
-                        ComboBox1.Items.Add(data_row13("taa01"))
+                        ComboBox1.Text = data_row13("taa01")
                     ElseIf close_lan = "2" Then
-                        ComboBox1.Items.Add(data_row13("taa02"))
+                        ComboBox1.Text = data_row13("taa02")
                     End If
                 End If
             Else
@@ -309,9 +309,9 @@ Partial Public Class Form72
                 If kk13 = 0 Then
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     If close_lan = "1" Or close_lan = "3" Then
-                        ComboBox38.Items.Add(data_row13("taa01"))
+                        ComboBox38.Text = data_row13("taa01")
                     ElseIf close_lan = "2" Then
-                        ComboBox38.Items.Add(data_row13("taa02"))
+                        ComboBox38.Text = data_row13("taa02")
                     End If
                 End If
             Else
@@ -336,8 +336,8 @@ Partial Public Class Form72
                 End If
 
             Next
-            ' Same fallback as above for the drarador029 lists. Here the flagged row becomes
-            ' ComboBox3's text instead of a new item.
+            ' Same fallback as above for the drarador029 lists: the flagged row becomes the
+            ' list's text.
             If bas253 = "" Then
                 query13 = "select * from drarador029 where taa03 ='1'"
                 data_adapter13 = New SqlDataAdapter(query13, CSUD)
@@ -365,9 +365,9 @@ Partial Public Class Form72
                 If kk13 = 0 Then
                     data_row13 = data_set13.Tables(0).Rows(kk13)
                     If close_lan = "1" Or close_lan = "3" Then
-                        ComboBox27.Items.Add(data_row13("taa01"))
+                        ComboBox27.Text = data_row13("taa01")
                     ElseIf close_lan = "2" Then
-                        ComboBox27.Items.Add(data_row13("taa02"))
+                        ComboBox27.Text = data_row13("taa02")
                     End If
                 End If
             Else
