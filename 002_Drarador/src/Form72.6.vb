@@ -135,7 +135,7 @@ Partial Public Class Form72
             Panel5.Visible = False
             Panel7.Visible = False
             Panel8.Visible = False
-            If bas652 = "" And bas652 = "67" Then
+            If bas652 = "" Or bas652 = "67" Then
                 SwitchButton1.Value = False
             ElseIf bas652 = "37" Then
                 SwitchButton1.Value = True
