@@ -249,7 +249,7 @@ Partial Public Class Form72
                 Dim serch As String = TextBox22.Text.Trim
                 ListBox26.Items.Clear()
                 If serch <> "" Then
-                    Dim asqas = "select * from treetable where acom like '%' + @serch + '%' AND aend = '3' AND cchek = '0' or acom like '%' + @serch + '%' AND aend = '1' AND cchek = '0' order by aname asc"
+                    Dim asqas = "select * from treetable where acom like '%' + @serch + '%' AND aend = '3' AND cchek = '0' order by aname asc"
                     Dim adapters As New SqlDataAdapter(asqas, CSUD)
                     adapters.SelectCommand.Parameters.AddWithValue("@serch", serch)
                     dss = New DataSet
