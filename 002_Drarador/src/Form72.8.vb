@@ -22,6 +22,10 @@ Partial Public Class Form72
         End Try
         Try
 
+            If ListBox1.SelectedItem Is Nothing Then
+                MsgBox("الرجاء اختيار المستخدم", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
+                Exit Sub
+            End If
             ' This is checked before any write, so a missing credit account leaves the stored
             ' settings untouched. The value was trimmed above, so whitespace alone counts as
             ' empty.
