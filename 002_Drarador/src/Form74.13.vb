@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class Form74
     Inherits System.Windows.Forms.Form
 
+    Private entryDeleteFailed As Boolean
+
     Sub insert_record_m(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, _
                          ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, _
                          ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String, ByVal t24 As String, _
@@ -168,12 +170,21 @@ Partial Public Class Form74
             If kk1 >= 0 Then
                 For i = 0 To kk1
                     Me.data_row1 = Me.data_set1.Tables(0).Rows(i)
+                    If (Me.data_row1.Item("bill933").ToString = "أولية" AndAlso Get_t(data_row1.Item("bill910").ToString, 2) = Nothing) _
+                        OrElse (Me.data_row1.Item("bill933").ToString = "مصنعة" AndAlso Get_t(data_row1.Item("bill926").ToString, 2) = Nothing) Then
+                        MsgBox("عذراً الرجاء التحقق من اسم المادة ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه") : Exit Sub
+                    End If
+                Next
+                entryDeleteFailed = False
+                For i = 0 To kk1
+                    Me.data_row1 = Me.data_set1.Tables(0).Rows(i)
                     ' Each bill row's bill933 value decides which table holds its entry and which
                     ' bkind marks it. Rows with any other value are skipped.
                     If Me.data_row1.Item("bill933").ToString = "أولية" Then
                         name2 = Get_t(data_row1.Item("bill910").ToString, 2)
-                        ' Returning here leaves the entries already deleted for earlier rows in
-                        ' place. Each delete opens its own connection and there is no transaction.
+                        ' Names are checked for every row before any delete, so this return is not
+                        ' reached after earlier deletes. Each delete opens its own connection and
+                        ' there is no transaction.
                         If name2 = Nothing Then
                             MsgBox("عذراً الرجاء التحقق من اسم المادة ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه") : Exit Sub
                         End If
@@ -182,12 +193,12 @@ Partial Public Class Form74
                         name2 = Modify_table(Me.data_row1.Item("bill919").ToString)
                         name2 = Modify_table(name2)
                         name2 = Modify_table(name2)
-                        delet_record10(name2, "bnumber", CStr(Val(Me.ToolStripTextBox1.Text.Trim)), "bkind", "فاتورة تصنيع")
+                        If name2 <> "" Then delet_record10(name2, "bnumber", CStr(Val(Me.ToolStripTextBox1.Text.Trim)), "bkind", "فاتورة تصنيع")
                     ElseIf Me.data_row1.Item("bill933").ToString = "مخصص" Then
                         name2 = Modify_table(Me.data_row1.Item("bill924").ToString)
                         name2 = Modify_table(name2)
                         name2 = Modify_table(name2)
-                        delet_record10(name2, "bnumber", CStr(Val(Me.ToolStripTextBox1.Text.Trim)), "bkind", "فاتورة تصنيع")
+                        If name2 <> "" Then delet_record10(name2, "bnumber", CStr(Val(Me.ToolStripTextBox1.Text.Trim)), "bkind", "فاتورة تصنيع")
                     ElseIf Me.data_row1.Item("bill933").ToString = "مصنعة" Then
                         name2 = Get_t(data_row1.Item("bill926").ToString, 2)
                         If name2 = Nothing Then
@@ -210,6 +221,7 @@ Partial Public Class Form74
 
                 ' The bill9 rows are removed only after the entry deletes, because the loop above
                 ' needs their bill910, bill919, bill924 and bill926 values.
+                If entryDeleteFailed Then Exit Sub
                 delet_record20("bill9", "bill901", Modify_num(Val(Me.ToolStripTextBox1.Text.Trim)))
                 ' This is keyed on now_number_bill, not on the text box. It must hold the number
                 ' of the bill just deleted, or the daily rows of another bill are removed.
@@ -256,6 +268,7 @@ Partial Public Class Form74
             oCmd.Connection.Open()
             myCommand.ExecuteNonQuery()
         Catch ex As Exception
+            entryDeleteFailed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2081")
         Finally
             oCmd.Connection.Close()
