@@ -69,12 +69,18 @@ Partial Public Class Form74
         GroupBox22.Visible = False
     End Sub
 
+    Private insert30_failed As Boolean
+
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         '--------------ارقام فواتير المبيعات المؤقتة ---17--
         invoice_id = ToolStripTextBox1.Text.Trim
         ' invoice_id is set first because Process2_Exited reads it for every row. The success
-        ' message below appears even if some inserts failed inside Insert_record30.
+        ' message below appears only if no insert failed inside Insert_record30.
+        insert30_failed = False
         Process2_Exited(sender, e)
+        If insert30_failed Then
+            Exit Sub
+        End If
 
         MsgBox("لقد تم حفظ طلب الشراء الحال بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         '-----------------------
@@ -96,7 +102,7 @@ Partial Public Class Form74
                     date_ly = ListView2.Items(i29).SubItems(1).Text.Trim
                     Dim s03 = ListView2.Items(i29).SubItems(2).Text.Trim '*
 
-                    ' s42 fills both the fifth and the twelfth value of the row.
+                    ' s42 fills the fifth value of the row and s44 the twelfth.
                     Dim s42 = ListView2.Items(i29).SubItems(3).Text.Trim '2-
                     Dim s43 = ListView2.Items(i29).SubItems(4).Text.Trim '3-
                     Dim s44 = ListView2.Items(i29).SubItems(5).Text.Trim '3-
@@ -106,7 +112,7 @@ Partial Public Class Form74
 
                     ' A failed row does not stop the loop, since Insert_record30 catches its own
                     ' errors; the remaining checked lines are still written.
-                    Insert_record30("libraa07", "1", date_ly, invoice_id, s03, s42, ToolStripComboBox2.Text, ComboBox1.Text, user_name, s01, s43, s42, s04, "", "", "", "", "1", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    Insert_record30("libraa07", "1", date_ly, invoice_id, s03, s42, ToolStripComboBox2.Text, ComboBox1.Text, user_name, s01, s43, s44, s04, "", "", "", "", "1", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 End If
             Next
 
@@ -130,7 +136,7 @@ Partial Public Class Form74
 
     ''' <summary>
     ''' Opens a fresh connection for this one row. Any error is shown in a message box and
-    ''' swallowed, so the caller cannot tell whether the row was written.
+    ''' recorded in insert30_failed.
     ''' </summary>
     Public Sub Insert_record30(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String, ByVal t24 As String, ByVal t25 As String, ByVal t26 As String, ByVal t27 As String, ByVal t28 As String, ByVal t29 As String, ByVal t30 As String)
         oCmd = New SqlCommand
@@ -141,6 +147,7 @@ Partial Public Class Form74
             oCmd.Connection.Open()
             Command1.ExecuteNonQuery()
         Catch ex As Exception
+            insert30_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5484")
         Finally
             oCmd.Connection.Close()
@@ -154,7 +161,10 @@ Partial Public Class Form74
 
     Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem17.Click
 
-        ' CurrentRow is Nothing when the grid has no current row, and this line would then throw.
+        ' CurrentRow is Nothing when the grid has no current row, and nothing is removed then.
+        If DataGridView1.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         uu = DataGridView1.CurrentRow.Index
         DataGridView1.Rows.RemoveAt(uu)
         ' Colours and row numbers are redone because the indexes below the removed row shift up by
@@ -184,7 +194,7 @@ Partial Public Class Form74
                 ''-----------------
                 SaveSetting("Drarador", "ranom", "flat55", 1)
                 '   ''-----------------
-                serch1 = "1"
+                serch_name1 = "1"
             End If
             If serch_name1 = "1" Then
                 RadioButton6.Checked = True
