@@ -75,6 +75,7 @@ Partial Public Class Form74
                     If Rows2 = 0 Then
                         data_row1 = data_set1.Tables(0).Rows(Rows2)
                         With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                            .Items.Clear()
                             ' The unit list always gets unite1. unite2 and unite3 are added only
                             ' when they are not empty strings.
                             .Items.Add(data_row1("unite1"))
@@ -118,6 +119,7 @@ Partial Public Class Form74
                         If Rows2 = 0 Then
                             data_row1 = data_set1.Tables(0).Rows(Rows2)
                             With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                                .Items.Clear()
                                 .Items.Add(data_row1("unite1"))
                                 If data_row1("unite2") <> "" Then
                                     .Items.Add(data_row1("unite2"))
@@ -153,6 +155,7 @@ Partial Public Class Form74
                                 data_row1 = data_set1.Tables(0).Rows(Rows2)
                                 unit = CStr(DataGridView1.Item(3, uu).Value)
                                 With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                                    .Items.Clear()
                                     .Items.Add(data_row1("unite1"))
                                     If data_row1("unite2") <> "" Then
                                         .Items.Add(data_row1("unite2"))
@@ -192,6 +195,7 @@ Partial Public Class Form74
                                     DataGridView1.Item(0, uu).Value = data_row1("mnumber")
                                     DataGridView1.Item(1, uu).Value = data_row1("mname")
                                     With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                                        .Items.Clear()
                                         .Items.Add(data_row1("unite1"))
                                         If data_row1("unite2") <> "" Then
                                             .Items.Add(data_row1("unite2"))
@@ -248,6 +252,7 @@ Partial Public Class Form74
                                         DataGridView1.Item(0, uu).Value = data_row1("trem10")
                                         DataGridView1.Item(1, uu).Value = data_row1("mname")
                                         With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                                            .Items.Clear()
                                             .Items.Add(data_row1("unite1"))
                                             If data_row1("unite2") <> "" Then
                                                 .Items.Add(data_row1("unite2"))
@@ -293,6 +298,7 @@ Partial Public Class Form74
                                             DataGridView1.Item(0, uu).Value = data_row1("trem11")
                                             DataGridView1.Item(1, uu).Value = data_row1("mname")
                                             With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                                                .Items.Clear()
                                                 .Items.Add(data_row1("unite1"))
                                                 If data_row1("unite2") <> "" Then
                                                     .Items.Add(data_row1("unite2"))
@@ -362,6 +368,7 @@ Partial Public Class Form74
                         DataGridView1.Item(0, uu).Value = data_row1("mnumber")
                         DataGridView1.Item(1, uu).Value = data_row1("mname")
                         With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                            .Items.Clear()
                             .Items.Add(data_row1("unite1"))
                             If data_row1("unite2") <> "" Then
                                 .Items.Add(data_row1("unite2"))
@@ -394,6 +401,7 @@ Partial Public Class Form74
                             DataGridView1.Item(0, uu).Value = data_row1("mnumber")
                             DataGridView1.Item(1, uu).Value = data_row1("mname")
                             With CType(Me.DataGridView1.Rows(uu).Cells("Column3"), DataGridViewComboBoxCell)
+                                .Items.Clear()
                                 .Items.Add(data_row1("unite1"))
                                 If data_row1("unite2") <> "" Then
                                     .Items.Add(data_row1("unite2"))
@@ -429,6 +437,7 @@ Partial Public Class Form74
                     End If
                 Else
                     ' An empty name cell opens the search panel with an empty search text.
+                    mow_data1_row = ron
                     DataGridView1.Enabled = False
                     GroupBox3.Visible = True
                     GroupBox3.BringToFront()
