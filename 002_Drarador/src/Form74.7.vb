@@ -96,6 +96,7 @@ Partial Public Class Form74
             data_adapter39.Fill(data_set39)
             kk39 = data_set39.Tables(0).Rows.Count - 1
             If kk39 >= 0 Then
+                wer_hous = "0"
                 For i39 As Integer = "0" To kk39
                     data_row39 = data_set39.Tables(0).Rows(i39)
                     If CStr(data_row39("sname")) = t1 Then
@@ -206,7 +207,7 @@ Partial Public Class Form74
                             Exit For
                         End If
                         ' Only the first row named t1 is used. A match beyond the 35th row, or no
-                        ' match at all, leaves wer_hous holding the value from the previous call.
+                        ' match at all, leaves wer_hous at 0.
                         Exit For
                     End If
                 Next
