@@ -82,6 +82,7 @@ Partial Public Class Form74
                     If hh = 0 Then
                         data_row1 = data_set1.Tables(0).Rows(hh)
                         Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                        lop16.Items.Clear()
                         lop16.Items.Add(data_row1.Item("unite1"))
                         ' Only non-empty second and third units are offered in the unit list. The
                         ' first unit is always added.
@@ -105,6 +106,7 @@ Partial Public Class Form74
                         If hh = 0 Then
                             data_row1 = data_set1.Tables(0).Rows(hh)
                             Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                            lop16.Items.Clear()
                             lop16.Items.Add(data_row1.Item("unite1"))
                             If data_row1.Item("unite2") <> "" Then
                                 lop16.Items.Add(data_row1.Item("unite2"))
@@ -129,6 +131,7 @@ Partial Public Class Form74
                             If hh = 0 Then
                                 data_row1 = data_set1.Tables(0).Rows(hh)
                                 Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                                lop16.Items.Clear()
                                 lop16.Items.Add(data_row1.Item("unite1"))
                                 If data_row1.Item("unite2") <> "" Then
                                     lop16.Items.Add(data_row1.Item("unite2"))
@@ -157,6 +160,7 @@ Partial Public Class Form74
                                     DataGridView4.Item(1, uu4).Value = data_row1.Item("mname")
 
                                     Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                                    lop16.Items.Clear()
                                     lop16.Items.Add(data_row1.Item("unite1"))
                                     If data_row1.Item("unite2") <> "" Then
                                         lop16.Items.Add(data_row1.Item("unite2"))
@@ -200,6 +204,7 @@ Partial Public Class Form74
                                             DataGridView4.Item(0, uu4).Value = data_row1.Item("trem10")
                                             DataGridView4.Item(1, uu4).Value = data_row1.Item("mname")
                                             Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                                            lop16.Items.Clear()
                                             lop16.Items.Add(data_row1.Item("unite1"))
                                             If data_row1.Item("unite2") <> "" Then
                                                 lop16.Items.Add(data_row1.Item("unite2"))
@@ -238,6 +243,7 @@ Partial Public Class Form74
                                                     DataGridView4.Item(0, uu4).Value = data_row1.Item("trem11")
                                                     DataGridView4.Item(1, uu4).Value = data_row1.Item("mname")
                                                     Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                                                    lop16.Items.Clear()
                                                     lop16.Items.Add(data_row1.Item("unite1"))
                                                     If data_row1.Item("unite2") <> "" Then
                                                         lop16.Items.Add(data_row1.Item("unite2"))
@@ -281,6 +287,7 @@ Partial Public Class Form74
                                         DataGridView4.Item(0, uu4).Value = data_row1.Item("mnumber")
                                         DataGridView4.Item(1, uu4).Value = data_row1.Item("mname")
                                         Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                                        lop16.Items.Clear()
                                         lop16.Items.Add(data_row1.Item("unite1"))
                                         If data_row1.Item("unite2") <> "" Then
                                             lop16.Items.Add(data_row1.Item("unite2"))
@@ -339,6 +346,7 @@ Partial Public Class Form74
                         DataGridView4.Item(0, uu4).Value = data_row1.Item("mnumber")
                         DataGridView4.Item(1, uu4).Value = data_row1.Item("mname")
                         Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                        lop16.Items.Clear()
                         lop16.Items.Add(data_row1.Item("unite1"))
                         If data_row1.Item("unite2") <> "" Then
                             lop16.Items.Add(data_row1.Item("unite2"))
@@ -360,6 +368,7 @@ Partial Public Class Form74
                             DataGridView4.Item(0, uu4).Value = data_row1.Item("mnumber")
                             DataGridView4.Item(1, uu4).Value = data_row1.Item("mname")
                             Dim lop16 As DataGridViewComboBoxCell = DataGridView4.Rows(uu4).Cells("Column43")
+                            lop16.Items.Clear()
                             lop16.Items.Add(data_row1.Item("unite1"))
                             If data_row1.Item("unite2") <> "" Then
                                 lop16.Items.Add(data_row1.Item("unite2"))
@@ -382,8 +391,9 @@ Partial Public Class Form74
                         End If
                     End If
                 Else
-                    ' Unlike the empty-code path, this one leaves mow_data1_row unchanged and does
-                    ' not exit. The recalculation below therefore still runs.
+                    ' Unlike the empty-code path, this one does not exit. The recalculation below
+                    ' therefore still runs.
+                    mow_data1_row = ron
                     DataGridView4.Enabled = False
                     GroupBox3.Visible = True
                     GroupBox3.BringToFront()
