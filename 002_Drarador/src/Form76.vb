@@ -83,7 +83,7 @@ Public Class Form76
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
