@@ -260,6 +260,8 @@ Partial Public Class Form77
                     name = Modify_table(data_row1("taa02"))
                     name = Modify_table(name)
                     name = Modify_table(name)
+                Else
+                    name = ""
                 End If
                 If data_row1("taa54") <> "" Then
                     name4 = Modify_table(data_row1("taa54"))
@@ -416,10 +418,17 @@ Partial Public Class Form77
     End Sub
 
     Private Sub Label10_TextChanged(sender As Object, e As EventArgs) Handles Label10.TextChanged
-        ' This repeats Label15_TextChanged without its Try, so non-numeric text in either label
-        ' throws from this handler. Changes to one handler need the same change in the other.
-        Dim c As Decimal = New Decimal(CDbl(Label15.Text))
-        Dim b As Decimal = New Decimal(CDbl(Label10.Text))
+        ' This repeats Label15_TextChanged. Changes to one handler need the same change in the
+        ' other.
+        Dim c As Decimal
+        Dim b As Decimal
+        Try
+            c = New Decimal(CDbl(Label15.Text))
+            b = New Decimal(CDbl(Label10.Text))
+        Catch
+            c = Nothing
+            b = Nothing
+        End Try
         Dim sum As Decimal = c - b
         If sum < 0 Then
             Label34.Text = CDbl(Format(Math.Abs(sum), countn))
