@@ -322,7 +322,7 @@ Partial Public Class Form77
                 ToolStripComboBox2.Text = bas488
                 ToolStripLabel3.Text = user_name
 
-                ToolStripLabel3.Text = ""
+                ToolStripLabel9.Text = ""
 
                 TextBox2.Text = ""
                 Label29.Text = 0
