@@ -72,8 +72,10 @@ Partial Public Class Form77
         Call AutoNumberDataGridRows(DataGridView3)
 
 
-        ' After the removal, uu points to the row that moved up into the deleted position.
-        DataGridView1.CurrentCell = DataGridView1.Rows(uu).Cells("Column1")
+        ' After the removal, uu points to the row that moved up into the deleted position,
+        ' or to the new last row when the last row was deleted.
+        If uu >= DataGridView1.Rows.Count Then uu = DataGridView1.Rows.Count - 1
+        If uu >= 0 Then DataGridView1.CurrentCell = DataGridView1.Rows(uu).Cells("Column1")
 
 
     End Sub
@@ -81,6 +83,7 @@ Partial Public Class Form77
     Private Sub ToolStripMenuItem15_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click
         uu = DataGridView1.CurrentRow.Index
         DataGridView1.Rows.Insert(uu)
+        DataGridView3.Rows.Insert(uu)
         Call coloring_rows_DataGridView(DataGridView1)
         Call AutoNumberDataGridRows(DataGridView1)
     End Sub
@@ -88,6 +91,7 @@ Partial Public Class Form77
     Private Sub ToolStripMenuItem16_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem16.Click
         uu = DataGridView1.CurrentRow.Index
         DataGridView1.Rows.Insert(uu + 1)
+        DataGridView3.Rows.Insert(uu + 1)
         Call coloring_rows_DataGridView(DataGridView1)
         Call AutoNumberDataGridRows(DataGridView1)
     End Sub
@@ -108,7 +112,7 @@ Partial Public Class Form77
             data_set3 = New DataSet
             Call data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
-            If kk3 = Nothing Then
+            If kk3 < 0 Then
             Else
                 data_row3 = data_set3.Tables(0).Rows(kk3)
                 bac.Show()
