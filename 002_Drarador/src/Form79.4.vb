@@ -184,10 +184,7 @@ Partial Public Class Form79
             '*************************************************************************************
             strSQL1 = "select * from treetable1 where trem10 like '%' + @d + '%' AND mchek = 1 " & _
             "or trem10 like '%' + @d + '%' AND mchek = 4 " & _
-            "or trem10 like '%' + @d + '%' AND mchek = 5 " & _
-            "or trem11 like '%' + @d + '%' AND mchek = 1 " & _
-            "or trem11 like '%' + @d + '%' AND mchek = 4 " & _
-            "or trem11 like '%' + @d + '%' AND mchek = 5 order by mname asc"
+            "or trem10 like '%' + @d + '%' AND mchek = 5 order by mname asc"
 
             data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
             data_adapter1.SelectCommand.Parameters.AddWithValue("@d", d)
