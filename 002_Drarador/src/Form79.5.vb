@@ -223,6 +223,14 @@ Partial Public Class Form79
             For i = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(i)
                 nameh = data_row2.Item("mname")
+                item = ListView1.Items.Add(data_row2("mnumber"))
+                If close_lan = "1" Or close_lan = "3" Then
+                    item.SubItems.Add(nameh)
+                    item.SubItems.Add(data_row2("unite1"))
+                ElseIf close_lan = "2" Then
+                    item.SubItems.Add(data_row2("trem1"))
+                    item.SubItems.Add(data_row2("trem25"))
+                End If
             Next
             ListView1.Visible = True
             ListView1.BringToFront()
@@ -234,7 +242,7 @@ Partial Public Class Form79
     Private Sub TextBox2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox2.Leave
         Try
 
-            If TextBox1.Text.Trim = "" Then
+            If TextBox2.Text.Trim = "" Then
                 Exit Sub
             End If
             ListBox2.Items.Clear()
