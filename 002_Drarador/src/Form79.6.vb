@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class Form79
     Inherits System.Windows.Forms.Form
 
+    Private save_failed As Boolean
+
     Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton2.Click
         Try
             If MessageBox.Show("هل تريد حفظ الاسعار بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) = Windows.Forms.DialogResult.OK Then
@@ -15,6 +17,7 @@ Partial Public Class Form79
                 Dim noo, name1, pro1, pro2, pro3, pro4, chk1, chk2, chk3, chk4, mnum, kil As String
                 kk1 = DataGridView1.RowCount
                 Dim intValue1 As Integer = kk1.ToString
+                save_failed = False
                 For i = 0 To intValue1 - 1
 
                     ' The loop stops at the first row whose item number is Nothing or empty, so
@@ -120,7 +123,9 @@ Partial Public Class Form79
 
                 Next
 
-                MsgBox("لقد تمت عملية حفظ الاسعار الجديدة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                If Not save_failed Then
+                    MsgBox("لقد تمت عملية حفظ الاسعار الجديدة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                End If
 
             End If
         Catch myerror As Exception
@@ -154,8 +159,9 @@ Partial Public Class Form79
             ' already saved stay saved if a later row fails.
             RUNsTR.ExecuteNonQuery()
         Catch myerror As Exception
-            ' The error is shown and swallowed here, so the caller moves on to the next row and
-            ' still shows its success message at the end.
+            ' The error is shown and recorded here, so the caller moves on to the next row and
+            ' does not show its success message at the end.
+            save_failed = True
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A2176")
         Finally
             ' Runs even when Open fails, so a connection is never left open.
@@ -178,6 +184,7 @@ Partial Public Class Form79
             oCmd.Connection.Open()
             RUNsTR.ExecuteNonQuery()
         Catch myerror As Exception
+            save_failed = True
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A2177")
         Finally
             oCmd.Connection.Close()
@@ -199,6 +206,7 @@ Partial Public Class Form79
             oCmd.Connection.Open()
             RUNsTR.ExecuteNonQuery()
         Catch myerror As Exception
+            save_failed = True
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A2177")
         Finally
             oCmd.Connection.Close()
@@ -221,6 +229,7 @@ Partial Public Class Form79
             oCmd.Connection.Open()
             RUNsTR.ExecuteNonQuery()
         Catch myerror As Exception
+            save_failed = True
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A2178")
         Finally
             oCmd.Connection.Close()
@@ -242,6 +251,7 @@ Partial Public Class Form79
             oCmd.Connection.Open()
             RUNsTR.ExecuteNonQuery()
         Catch myerror As Exception
+            save_failed = True
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A2178")
         Finally
             oCmd.Connection.Close()
