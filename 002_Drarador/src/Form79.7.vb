@@ -26,12 +26,13 @@ Partial Public Class Form79
             ' This test comes first, so text in TextBox3 or TextBox1 always wins. The category and
             ' list-all searches run only when both are empty.
             If (TextBox3.Text.Trim <> "" Or TextBox1.Text.Trim <> "") Then
+                Dim searchCode As String = If(TextBox3.Text.Trim <> "", TextBox3.Text.Trim, TextBox1.Text.Trim)
 
                 ' One search value is matched against all three unit codes, so typing the code of
                 ' any unit finds the same item row.
                 strSQL1 = "select * from treetable1 where mnumber = @num or trem10 = @num or trem11 = @num "
                 data_adapter1 = New System.Data.SqlClient.SqlDataAdapter(strSQL1, CSUD)
-                data_adapter1.SelectCommand.Parameters.AddWithValue("@num", TextBox3.Text.Trim)
+                data_adapter1.SelectCommand.Parameters.AddWithValue("@num", searchCode)
                 data_set1 = New System.Data.DataSet
                 data_adapter1.Fill(data_set1)
                 ' kk1 is the last row index, so kk1 = 0 means exactly one match. No match (-1) or
@@ -133,7 +134,7 @@ Partial Public Class Form79
                         DataGridView1.Rows(dgv_r_79).Cells("Column11").Value = data_row1("discount")
                         DataGridView1.Rows(dgv_r_79).Cells("Column12").Value = data_row1("trem7")
 
-                    ElseIf data_row1("mnumber") = TextBox3.Text.Trim Then
+                    ElseIf data_row1("mnumber") = searchCode Then
 
                         ' Without RadioButton4, the matched code decides the unit, and the
                         ' matching radio button is checked to show it. mnumber is tested before
@@ -159,7 +160,7 @@ Partial Public Class Form79
                         DataGridView1.Rows(dgv_r_79).Cells("Column11").Value = data_row1("discount")
                         DataGridView1.Rows(dgv_r_79).Cells("Column12").Value = data_row1("trem7")
 
-                    ElseIf data_row1("trem10") = TextBox3.Text.Trim Then
+                    ElseIf data_row1("trem10") = searchCode Then
 
                         ' Reached when the typed text equals trem10 but not mnumber. Only the
                         ' second unit is shown, with its derived price.
@@ -192,7 +193,7 @@ Partial Public Class Form79
                         DataGridView1.Rows(0).Cells("Column11").Value = data_row1("discount")
                         DataGridView1.Rows(0).Cells("Column12").Value = data_row1("trem7")
 
-                    ElseIf data_row1("trem11") = TextBox3.Text.Trim Then
+                    ElseIf data_row1("trem11") = searchCode Then
 
                         ' Reached when the typed text equals trem11 but neither mnumber nor
                         ' trem10. Only the third unit is shown.
