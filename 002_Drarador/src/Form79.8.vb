@@ -154,7 +154,9 @@ Partial Public Class Form79
                         ElseIf RadioButton6.Checked = True Then
                             mrb = CDbl(mrb.ToString("N2"))
                         End If
-                        If ComboBox2.Text = "مستهلك" Then
+                        If kk26 < 0 Then
+                            ' An item with no movement rows keeps its current price.
+                        ElseIf ComboBox2.Text = "مستهلك" Then
                             DataGridView1.Rows(i).Cells("Column10").Value = mrb
                         ElseIf ComboBox2.Text = "مفرق" Then
                             DataGridView1.Rows(i).Cells("Column9").Value = mrb
@@ -186,6 +188,8 @@ Partial Public Class Form79
                                 kmaizh = t_posta + roundt
                                 kmaizh = CDbl(kmaizh.ToString(countn))
                                 kmaizhzidt = kmaizh
+                            Else
+                                kmaizhzidt = t_posta + roundt
                             End If
                             If ComboBox1.Text = "مستهلك" Then
                                 DataGridView1.Rows(i).Cells("Column10").Value = kmaizhzidt
