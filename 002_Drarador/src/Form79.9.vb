@@ -15,7 +15,7 @@ Partial Public Class Form79
             ' follow calendar order, so the quarter tests below can compare strings. For example,
             ' a day in month 05 sorts after the 03/31 bound and at or before the 06/30 bound,
             ' which selects trem68.
-            dater = Format(Now, "yyyy/MM/dd")
+            dater = Format(Now, "yyyy\/MM\/dd")
             Dim yearr As String
             yearr = Format(Now, "yyyy")
 
@@ -127,12 +127,12 @@ Partial Public Class Form79
                                 ' margin is 12 * 100 / 92, about 13.04.
                                 Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) - Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column23").Value)
                                 ' Margin is profit as a percent of the net price, not of cost. A
-                                ' net price of zero makes the division non-finite, and converting
-                                ' that to Decimal throws, so the Catch ends the listing at that
-                                ' row.
-                                temp79 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value) * 100 / Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value)
-                                temp79 = CDbl(temp79.ToString(countn))
-                                Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
+                                ' net price of zero leaves the margin cell empty.
+                                If Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) <> 0 Then
+                                    temp79 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value) * 100 / Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value)
+                                    temp79 = CDbl(temp79.ToString(countn))
+                                    Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
+                                End If
 
                                 If dater <= date31march Then
                                     ' The quarter's rate, read with Val as the invoices read it: an item
@@ -194,9 +194,11 @@ Partial Public Class Form79
                                     Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value = data_row4.Item("pro6") - temp72
                                 End If
                                 Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) - Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column23").Value)
-                                temp79 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value) * 100 / Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value)
-                                temp79 = CDbl(temp79.ToString(countn))
-                                Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
+                                If Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) <> 0 Then
+                                    temp79 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value) * 100 / Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value)
+                                    temp79 = CDbl(temp79.ToString(countn))
+                                    Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
+                                End If
 
                                 If dater <= date31march Then
                                     temp80 = Val(data_row4.Item("trem61") & "")
@@ -255,9 +257,11 @@ Partial Public Class Form79
                                 Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value = data_row4.Item("pro6") - temp72
                             End If
                             Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) - Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column23").Value)
-                            temp79 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value) * 100 / Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value)
-                            temp79 = CDbl(temp79.ToString(countn))
-                            Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
+                            If Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value) <> 0 Then
+                                temp79 = Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column24").Value) * 100 / Val(Me.DataGridView2.Rows(dgv_r_79).Cells("Column18").Value)
+                                temp79 = CDbl(temp79.ToString(countn))
+                                Me.DataGridView2.Rows(dgv_r_79).Cells("Column25").Value = temp79
+                            End If
 
                             If dater <= date31march Then
                                 temp80 = Val(data_row4.Item("trem61") & "")
