@@ -93,6 +93,10 @@ Partial Public Class Form8
 
         DataGrid1.TableStyles.Add(aTableStyle)
     End Sub
+    Private Function col_text(ByVal v As Object) As String
+        If IsDBNull(v) Then Return ""
+        Return CStr(v)
+    End Function
     Public Sub lode_sand(ByVal t1 As String)
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -119,32 +123,32 @@ Partial Public Class Form8
                 ' and next.
                 TextBox1.Text = Val(data_row6("bnumber"))
                 old_number = TextBox1.Text
-                now_orderz = data_row6("orderz")
-                ' Assigning a null column to these controls throws. The Catch reports it, and the
-                ' fields set before that point keep this voucher's values.
-                TextBox3.Text = data_row6("gacount")
+                now_orderz = col_text(data_row6("orderz"))
+                ' A null column is shown as empty text, so every field below is set from this
+                ' voucher.
+                TextBox3.Text = col_text(data_row6("gacount"))
                 old_name = TextBox3.Text
-                ComboBox1.Text = data_row6("bon19")
-                ComboBox6.Text = data_row6("bon18")
-                TextBox4.Text = data_row6("bon17")
-                TextBox5.Text = data_row6("bon16")
-                Label31.Text = data_row6("bon3")
-                TextBox9.Text = data_row6("bon12")
-                ComboBox19.Text = data_row6("bon1")
-                TextBox2.Text = data_row6("bnote")
-                DomainUpDown1.Text = data_row6("brank")
-                Label78.Text = data_row6("bname")
-                Label68.Text = data_row6("bon20")
-                ComboBox2.Text = data_row6("bon11")
-                ComboBox3.Text = data_row6("bon13")
-                DateTimePicker1.Text = data_row6("dedate")
-                ComboBox11.Text = data_row6("bon4")
-                TextBox8.Text = data_row6("bon5")
-                TextBox7.Text = data_row6("bon8")
-                DateTimePicker3.Text = data_row6("bon9")
-                ComboBox4.Text = data_row6("bon10")
-                Label18.Text = data_row6("bal1")
-                Label17.Text = data_row6("bal2")
+                ComboBox1.Text = col_text(data_row6("bon19"))
+                ComboBox6.Text = col_text(data_row6("bon18"))
+                TextBox4.Text = col_text(data_row6("bon17"))
+                TextBox5.Text = col_text(data_row6("bon16"))
+                Label31.Text = col_text(data_row6("bon3"))
+                TextBox9.Text = col_text(data_row6("bon12"))
+                ComboBox19.Text = col_text(data_row6("bon1"))
+                TextBox2.Text = col_text(data_row6("bnote"))
+                DomainUpDown1.Text = col_text(data_row6("brank"))
+                Label78.Text = col_text(data_row6("bname"))
+                Label68.Text = col_text(data_row6("bon20"))
+                ComboBox2.Text = col_text(data_row6("bon11"))
+                ComboBox3.Text = col_text(data_row6("bon13"))
+                DateTimePicker1.Text = col_text(data_row6("dedate"))
+                ComboBox11.Text = col_text(data_row6("bon4"))
+                TextBox8.Text = col_text(data_row6("bon5"))
+                TextBox7.Text = col_text(data_row6("bon8"))
+                DateTimePicker3.Text = col_text(data_row6("bon9"))
+                ComboBox4.Text = col_text(data_row6("bon10"))
+                Label18.Text = col_text(data_row6("bal1"))
+                Label17.Text = col_text(data_row6("bal2"))
                 ' For get_exbal 1 or 3, the line total goes to Label9 and Label63, and Label10 is
                 ' zero. The opening figure is bal1 if positive, else minus bal2. Example: bal1 0,
                 ' bal2 300 and total 500 give 200 in Label11. A total of 100 gives -200 in
