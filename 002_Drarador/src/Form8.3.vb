@@ -24,8 +24,8 @@ Partial Public Class Form8
         Try
 
 
-            Dim Ax As New System.Windows.Forms.WebBrowser
-            Dim Bx As New System.Windows.Forms.WebBrowser
+            Dim Ax As System.Windows.Forms.WebBrowser
+            Dim Bx As System.Windows.Forms.WebBrowser
             Dim str1 As String
             Dim str2 As String
             Dim str4 As String
@@ -51,8 +51,8 @@ Partial Public Class Form8
             '-----------------------------------------------------
             If t1 = "s" Then
                 ' str2 is the customer copy. The header bas586, working hours bas587 and enquiry
-                ' line bas588 are added only in these four patterns. A later field set while an
-                ' earlier one is empty matches no branch and leaves str2 unset.
+                ' line bas588 are added in these four patterns; any other mix adds each field that
+                ' is set.
                 If bas586 = "" And bas587 = "" And bas588 = "" Then
                     str2 = "نشكر لكم سدادكم مبلغ:" + nl + t3 + nl + "بسند قبض رقم:" + nl + t4
                 ElseIf bas586 <> "" And bas587 = "" And bas588 = "" Then
@@ -64,9 +64,12 @@ Partial Public Class Form8
                 ElseIf bas586 <> "" And bas587 <> "" And bas588 <> "" Then
                     str2 = bas586 + nl + "نشكر لكم سدادكم مبلغ:" + nl + t3 + nl + "بسند قبض رقم:" + nl + t4 _
                     + nl + "أوقات الدوام: " + bas587 + nl + "للاستفسار: " + bas588
+                Else
+                    str2 = If(bas586 <> "", bas586 + nl, "") + "نشكر لكم سدادكم مبلغ:" + nl + t3 + nl + "بسند قبض رقم:" + nl + t4 _
+                    + If(bas587 <> "", nl + "أوقات الدوام: " + bas587, "") + If(bas588 <> "", nl + "للاستفسار: " + bas588, "")
                 End If
             ElseIf t1 = "u" Then
-                ' The edited-receipt wording follows the same four patterns.
+                ' The edited-receipt wording follows the same patterns.
                 If bas586 = "" And bas587 = "" And bas588 = "" Then
                     str2 = "تم تعديل استلام مبلغ:" + nl + t3 + nl + "بسند قبض رقم:" + nl + t4
                 ElseIf bas586 <> "" And bas587 = "" And bas588 = "" Then
@@ -78,6 +81,9 @@ Partial Public Class Form8
                 ElseIf bas586 <> "" And bas587 <> "" And bas588 <> "" Then
                     str2 = bas586 + nl + "تم تعديل استلام مبلغ:" + nl + t3 + nl + "بسند قبض رقم:" + nl + t4 _
                     + nl + "أوقات الدوام: " + bas587 + nl + "للاستفسار: " + bas588
+                Else
+                    str2 = If(bas586 <> "", bas586 + nl, "") + "تم تعديل استلام مبلغ:" + nl + t3 + nl + "بسند قبض رقم:" + nl + t4 _
+                    + If(bas587 <> "", nl + "أوقات الدوام: " + bas587, "") + If(bas588 <> "", nl + "للاستفسار: " + bas588, "")
                 End If
             End If
             '---------------------------------------------------------------------
@@ -107,6 +113,7 @@ Partial Public Class Form8
                             ' The request is a GET issued through the WebBrowser. Its reply is not
                             ' read here, so the message is counted and logged below whatever the
                             ' gateway answers.
+                            Ax = New_sender()
                             Ax.Navigate(str)
                             ' The part count is the text length over 70, rounded up. For example,
                             ' 141 characters gives 2.01, so 3 parts.
@@ -143,6 +150,7 @@ Partial Public Class Form8
                         If as_id.Trim <> "" Then
                             str1 = Conv_Uni_hex(str2)
                             Dim str As String = "http://brazilboxtech.com/api/send.aspx?username=YOUR_USERNAME&password=YOUR_PASSWORD&language=3&sender=" + Uri.EscapeDataString(If(send_name, "")) + "&mobile=" + Uri.EscapeDataString(as_id) + "&message=" + Uri.EscapeDataString(If(str1, "")) + ""
+                            Ax = New_sender()
                             Ax.Navigate(str)
                             txt_sms_l1 = str2.Length
                             txt_sms_l1 = txt_sms_l1 / 70
@@ -167,6 +175,7 @@ Partial Public Class Form8
                         If as_id.Trim <> "" Then
                             str1 = Conv_Uni_hex(str2)
                             Dim str As String = "http://brazilboxtech.com/api/send.aspx?username=YOUR_USERNAME&password=YOUR_PASSWORD&language=3&sender=" + Uri.EscapeDataString(If(send_name, "")) + "&mobile=" + Uri.EscapeDataString(as_id) + "&message=" + Uri.EscapeDataString(If(str1, "")) + ""
+                            Ax = New_sender()
                             Ax.Navigate(str)
                             txt_sms_l1 = str2.Length
                             txt_sms_l1 = txt_sms_l1 / 70
@@ -199,8 +208,9 @@ Partial Public Class Form8
                 End If
                 ' This is the same request form as the customer sends, but it carries str4.
                 Dim st78 As String = "http://brazilboxtech.com/api/send.aspx?username=YOUR_USERNAME&password=YOUR_PASSWORD&language=3&sender=" + Uri.EscapeDataString(If(send_name, "")) + "&mobile=" + Uri.EscapeDataString(as_id) + "&message=" + Uri.EscapeDataString(If(str1, "")) + ""
+                Ax = New_sender()
                 Ax.Navigate(st78)
-                txt_sms_l1 = str2.Length
+                txt_sms_l1 = str4.Length
                 txt_sms_l1 = txt_sms_l1 / 70
                 txt_sms_l = Ceiling(txt_sms_l1)
                 Call Insert_record1_1(acc_num, "1", "ارسال", 0, txt_sms_l, miladi_date,
@@ -214,13 +224,21 @@ Partial Public Class Form8
                     data_row2 = data_set2.Tables(0).Rows(0)
                     Call delet_record1_1(acc_num1, "serial", CStr(data_row2("serial")))
                 End If
-                Call Insert_record1_1(acc_num1, "1", miladi_date, as_id, str2, h46,
+                Call Insert_record1_1(acc_num1, "1", miladi_date, as_id, str4, h46,
                                    Hijri_date, "", user_name, txt_sms_l, "", "", "", "", "", "", "", "", "", "", "")
             End If
 
         Catch ex As Exception
 
         End Try
+    End Sub
+    Private Function New_sender() As System.Windows.Forms.WebBrowser
+        Dim w As New System.Windows.Forms.WebBrowser
+        AddHandler w.DocumentCompleted, AddressOf Sender_done
+        Return w
+    End Function
+    Private Sub Sender_done(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
+        DirectCast(sender, System.Windows.Forms.WebBrowser).Dispose()
     End Sub
     ''' <summary>
     ''' Checks a new receipt before the confirmation panel is shown, in this order: demo1 lock, cost
