@@ -679,12 +679,20 @@ Partial Public Class Form8
                     gg13a1.DrawString(ComboBox4.Text.Trim, hj22q11gh11pklm, Brushes.Black, New System.Drawing.RectangleF(p22w1113lm, p2w416e33lm, p22w23w11lm, p222116w167lm), zang2223r321pklm)
                 End If
 
+                fama11.Dispose() : pas11.Dispose() : asf11.Dispose() : sidna9.Dispose() : mojodi11.Dispose() : zamin912.Dispose()
+                horofFont11.Dispose() : tagh122.Dispose() : ozir11.Dispose() : mohr23.Dispose() : mra11.Dispose() : hj31.Dispose()
+                hj3q1.Dispose() : hj22q1.Dispose() : hj22q11gh1.Dispose() : hj22q11gh11p.Dispose() : hj22q11gh11pk.Dispose() : hj22q11gh11pklm.Dispose()
+                bp11.Dispose() : ur11.Dispose() : ui11.Dispose() : ui9.Dispose() : vorod11.Dispose() : yadab911.Dispose()
+                horofFormat11.Dispose() : ui122.Dispose() : khatir11.Dispose() : zang23.Dispose() : hay11.Dispose() : zang211.Dispose()
+                zang2221.Dispose() : zang2223321.Dispose() : zang2223r321.Dispose() : zang2223r321p.Dispose() : zang2223r321pk.Dispose() : zang2223r321pklm.Dispose()
+
 
             End If
 
         Catch ex As Exception
-            ' Any failure stops drawing at that field. Fields already drawn still print on the
-            ' page, and the message reports only the exception text.
+            ' Any failure stops drawing at that field and cancels the print job, so the partial
+            ' page is not printed, and the message reports only the exception text.
+            e.Cancel = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2715")
 
         End Try
