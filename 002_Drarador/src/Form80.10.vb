@@ -62,6 +62,7 @@ Partial Public Class Form80
     Private Sub DataGridView1_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellLeave
         Try
             If doa = 1 Then Exit Sub
+            If Me.DataGridView1.IsCurrentCellDirty Then Me.DataGridView1.CommitEdit(DataGridViewDataErrorContexts.Commit)
             Dim nu As String
             Dim lx As Integer
             Dim nn As Integer
@@ -166,6 +167,7 @@ Partial Public Class Form80
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+        If Me.DataGridView1.CurrentRow Is Nothing Then Exit Sub
         uu = Me.DataGridView1.CurrentRow.Index
         ' Inserts a blank row above the current row. The explicit renumber and recolour below also
         ' run when doa is 1, which the RowsAdded handler skips.
@@ -175,6 +177,7 @@ Partial Public Class Form80
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+        If Me.DataGridView1.CurrentRow Is Nothing Then Exit Sub
         uu = Me.DataGridView1.CurrentRow.Index
         ' Inserts below the current row. An index equal to the row count appends at the end.
         Me.DataGridView1.Rows.Insert(uu + 1)
@@ -183,6 +186,7 @@ Partial Public Class Form80
     End Sub
 
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
+        If Me.DataGridView1.CurrentRow Is Nothing Then Exit Sub
         uu = Me.DataGridView1.CurrentRow.Index
         Me.DataGridView1.Rows.RemoveAt(uu)
         Coloring_rows_DataGridView(Me.DataGridView1)
