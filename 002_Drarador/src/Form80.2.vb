@@ -228,7 +228,7 @@ Partial Public Class Form80
     End Sub
     Public Sub AutoNumberDataGridRows(ByVal dgv As DataGridView)
         Try
-            DataGridView1.RowHeadersWidth = 75
+            dgv.RowHeadersWidth = 75
             Dim b2 As Integer = 1
             ' Numbering starts at 1 and skips the new-row placeholder, so the empty entry row gets
             ' no number.
@@ -258,7 +258,7 @@ Partial Public Class Form80
             Dim jj As Integer
             For jj = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(jj)
-                If i = 0 Then
+                If jj = 0 Then
                     ComboBox19.Items.Add("")
                 End If
                 ComboBox19.Items.Add(data_row2("mklfa2"))
