@@ -298,6 +298,9 @@ Partial Public Class Form80
                                     Else
 
                                         mow_data1_row = mow_data1_row + 1
+                                        If mow_data1_row >= DataGridView1.Rows.Count Then
+                                            DataGridView1.Rows.Add()
+                                        End If
 
                                         Dim kk5 As DataGridViewComboBoxCell = CType(DataGridView1.Rows(mow_data1_row).Cells("Column6"), DataGridViewComboBoxCell)
                                         c = ListView1.Items(d1).SubItems(3).Text.Trim
