@@ -212,8 +212,8 @@ Partial Public Class Form80
     ''' Deletes the opening-stock invoice shown in ToolStripTextBox1. The order is: the item tables
     ''' named by each bill5 row, then the table from ComboBox4, then the "daily" journal rows, and
     ''' the bill5 rows last. bill5 goes last because its rows were already loaded into data_set89
-    ''' and supply the item codes for the loop. Each delete helper reports its own errors and
-    ''' returns, so a failed step does not stop the steps after it.
+    ''' and supply the item codes for the loop. Delet_record89 reports its error and rethrows, so a
+    ''' failed step stops the steps after it. Delet_record1 reports its error and returns.
     ''' </summary>
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Try
@@ -304,11 +304,10 @@ Partial Public Class Form80
 
                 Delet_record89("bill5", "bnumber", Modify_num(now_number_bill80), "bkind", mtyp)
                 ProgressBar1.Value = 20
+                ' The bar reaches 100 and the success message shows only when a bill5 row matched.
+                ProgressBar1.Value = 100
+                MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             End If
-            ' The bar reaches 100 and the success message shows even when no bill5 row matched,
-            ' because this runs outside the If.
-            ProgressBar1.Value = 100
-            MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
 
             ToolStripTextBox1_Leave(sender, e)
 
@@ -371,6 +370,7 @@ Partial Public Class Form80
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2198")
+            Throw
         Finally
             oCmd.Connection.Close()
 
