@@ -186,9 +186,11 @@ Partial Public Class Form81
             Dim s_mo, s_km, KKMM As String
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_T.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -216,9 +218,11 @@ Partial Public Class Form81
         ElseIf RadioButton4.Checked = True Then
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_M.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -264,9 +268,11 @@ Partial Public Class Form81
             Dim s_mo, s_km, KKMM As String
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_T.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -294,9 +300,11 @@ Partial Public Class Form81
         ElseIf RadioButton4.Checked = True Then
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_M.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -343,9 +351,11 @@ Partial Public Class Form81
             Dim s_mo, s_km, KKMM As String
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_T.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -390,9 +400,11 @@ Partial Public Class Form81
         ElseIf RadioButton4.Checked = True Then
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_M.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -411,7 +423,7 @@ Partial Public Class Form81
         End If
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton3.CheckedChanged
+    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
         pc_name = My.Computer.Name
         Label16.Text = pc_name
         If RadioButton1.Checked = True Then
@@ -439,9 +451,11 @@ Partial Public Class Form81
             Dim s_mo, s_km, KKMM As String
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_T.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
@@ -469,9 +483,11 @@ Partial Public Class Form81
         ElseIf RadioButton4.Checked = True Then
             Try
                 Dim CWH As System.Net.HttpWebRequest = DirectCast(System.Net.HttpWebRequest.Create("http://updates.example/nat/TXT_M.txt"), System.Net.HttpWebRequest)
-                Dim CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
-                Dim reader As New IO.StreamReader(CWX.GetResponseStream)
-                TXT_T = reader.ReadToEnd()
+                Using CWX As System.Net.HttpWebResponse = DirectCast(CWH.GetResponse, System.Net.HttpWebResponse)
+                    Using reader As New IO.StreamReader(CWX.GetResponseStream)
+                        TXT_T = reader.ReadToEnd()
+                    End Using
+                End Using
             Catch ex As Exception
                 If close_lan = "1" Or close_lan = "3" Then
                     MsgBox("الرجاء التحقق من اتصال الجهاز بشبكة الانترنت ", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
