@@ -315,7 +315,7 @@ Partial Public Class Form81
                 close_ii = 2
                 Application.Exit()
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2240")
             End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2240")
