@@ -373,7 +373,7 @@ Partial Public Class Form81
             data_adapter301.Fill(data_set301)
             kk301 = data_set301.Tables(0).Rows.Count - 1
             If kk301 >= 0 Then
-                data_row301 = data_set301.Tables(0).Rows(i)
+                data_row301 = data_set301.Tables(0).Rows(kk301)
                 TextBox4.Text = data_row301("taa02")
                 TextBox5.Text = data_row301("taa03")
                 ComboBox2.Text = data_row301("taa04")
