@@ -88,6 +88,8 @@ Partial Public Class Form81
         Dim myStreamReader As StreamReader = myProcess.StandardOutput
         ' now is the time to read the output of the process
         Dim myString As String = myStreamReader.ReadToEnd
+        myStreamReader.Close()
+        myProcess.Dispose()
         Return getMachineNameFromProcessOutput(myString) ' now please go and examine the following function
 
     End Function
