@@ -17,7 +17,7 @@ Public Class Form82
                 Column20.Items.Add(data_row2("sname"))
             Next ii
             Call lod1()
-            ' These run once at load. Rows loaded later by lod are neither recolored nor numbered.
+            ' These run at load and again each time lod fills the grid.
             Call coloring_rows_DataGridView(DataGridView3)
             Call AutoNumberDataGridRows(DataGridView3)
         Catch ex As Exception
@@ -115,6 +115,8 @@ Public Class Form82
                 DataGridView3.Rows(ii).Cells("Column20").Value = data_row5("bshow2")
                 DataGridView3.Rows(ii).Cells("Column23").Value = data_row5("bshow3")
             Next ii
+            Call coloring_rows_DataGridView(DataGridView3)
+            Call AutoNumberDataGridRows(DataGridView3)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - " + "A3208")
         End Try
@@ -130,8 +132,8 @@ Public Class Form82
             ' the first blank warehouse cell are not saved.
             Call delet_record10("bshow4", "bshow1", Me.ComboBox7.Text.Trim)
             Call lap_datagridveiw3()
-            ' Errors in delet_record10 and insert_record_li100 are shown there and not rethrown.
-            ' The loop keeps going and the success message below still appears.
+            ' Errors in delet_record10 and insert_record_li100 are shown there and then rethrown.
+            ' The save stops and the success message below does not appear.
             For ii As Integer = 0 To cr11
                 Call insert_record_li100("bshow4", Me.ComboBox7.Text.Trim, CStr(DataGridView3.Rows(ii).Cells("Column20").Value), CStr(DataGridView3.Rows(ii).Cells("Column23").Value), "", "", "", "", "", "", "", "", "")
             Next ii
@@ -155,6 +157,7 @@ Public Class Form82
             oCmd1.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - " + "A3215")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -186,6 +189,7 @@ Public Class Form82
             oCmd1.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - " + "A3210")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
