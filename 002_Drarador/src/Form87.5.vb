@@ -70,9 +70,9 @@ Partial Public Class Form87
     ''' handled before it stay saved.
     ''' </summary>
     Sub pr_photo()
+        Dim cn1 As SqlConnection = New SqlConnection(CSUD)
         Try
             Dim cnim As Integer
-            Dim cn1 As SqlConnection = New SqlConnection(CSUD)
             Dim file_name As String
             ' "n" removes the slot's photo. The select only checks that a row exists before
             ' calling the delete. data_row5 keeps the last row found.
@@ -93,10 +93,9 @@ Partial Public Class Form87
                 End If
             ElseIf picok <> "B" Then
                 cnim = 1
-                ' The old row is deleted before the new file is read. If the file cannot be
-                ' opened, the slot stays empty and the remaining slots are skipped. Errors inside
+                ' The new file is read before the old row is deleted. If the file cannot be
+                ' opened, the old photo stays and the remaining slots are skipped. Errors inside
                 ' delet_record1 are caught there, so the insert still runs after a failed delete.
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 ' Inserts go through cn1, a connection separate from the one delet_record1 uses.
                 ' cn1 is opened and closed around each insert.
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
@@ -111,6 +110,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 ' Passed as VarBinary sized to the file, so the whole byte array is sent as one
                 ' value.
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
@@ -134,7 +134,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok1 <> "B" Then
                 cnim = 10
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -143,6 +142,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -164,7 +164,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok2 <> "B" Then
                 cnim = 9
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -173,6 +172,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -194,7 +194,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok3 <> "B" Then
                 cnim = 8
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -203,6 +202,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -224,7 +224,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok4 <> "B" Then
                 cnim = 7
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -233,6 +232,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -254,7 +254,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok5 <> "B" Then
                 cnim = 2
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -263,6 +262,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -284,7 +284,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok6 <> "B" Then
                 cnim = 3
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -293,6 +292,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -314,7 +314,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok7 <> "B" Then
                 cnim = 4
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -323,6 +322,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -344,7 +344,6 @@ Partial Public Class Form87
                 End If
             ElseIf picok8 <> "B" Then
                 cnim = 5
-                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pc1 (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", cn1)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cmd.Parameters.AddWithValue("@txtx", CStr(cnim))
@@ -353,6 +352,7 @@ Partial Public Class Form87
                 Dim photo(file.Length - 1) As Byte
                 file.Read(photo, 0, photo.Length)
                 file.Close()
+                delet_record1("pc1", "txt", Label8.Text, "txtx", cnim)
                 Dim parameter As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, photo.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, photo)
                 cmd.Parameters.Add(parameter)
                 cn1.Open()
@@ -362,6 +362,8 @@ Partial Public Class Form87
         Catch ex As Exception
             ' Shows the first error from any slot. The slots handled before it are not undone.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2287")
+        Finally
+            cn1.Close()
         End Try
     End Sub
 
