@@ -77,15 +77,15 @@ Partial Public Class Form87
             ' still show it. Image.FromFile keeps the file open until the image is disposed.
             pht = pp1 & "dp1.png"
 
-            PictureBox1.Image = Image.FromFile(pht)
-            PictureBox2.Image = Image.FromFile(pht)
-            PictureBox3.Image = Image.FromFile(pht)
-            PictureBox4.Image = Image.FromFile(pht)
-            PictureBox5.Image = Image.FromFile(pht)
-            PictureBox7.Image = Image.FromFile(pht)
-            PictureBox8.Image = Image.FromFile(pht)
-            PictureBox9.Image = Image.FromFile(pht)
-            PictureBox10.Image = Image.FromFile(pht)
+            SetPictureImage(PictureBox1, Image.FromFile(pht))
+            SetPictureImage(PictureBox2, Image.FromFile(pht))
+            SetPictureImage(PictureBox3, Image.FromFile(pht))
+            SetPictureImage(PictureBox4, Image.FromFile(pht))
+            SetPictureImage(PictureBox5, Image.FromFile(pht))
+            SetPictureImage(PictureBox7, Image.FromFile(pht))
+            SetPictureImage(PictureBox8, Image.FromFile(pht))
+            SetPictureImage(PictureBox9, Image.FromFile(pht))
+            SetPictureImage(PictureBox10, Image.FromFile(pht))
             ' PictureBox11 is emptied rather than given the default and no photo row ever fills
             ' it.
             PictureBox11.Image = Nothing
@@ -454,7 +454,7 @@ Partial Public Class Form87
             If data_row4.Item("taa117") = "1" Then
                 RadioButton41.Checked = True
             ElseIf data_row4.Item("taa117") = "0" Then
-                RadioButton42.Checked = False
+                RadioButton42.Checked = True
             End If
 
             ' TextBox4 and TextBox3 are filled here but hidden at the end of the handler.
@@ -711,6 +711,12 @@ Partial Public Class Form87
         Label139.Visible = False
         RadioButton41.Visible = False
         RadioButton42.Visible = False
+    End Sub
+
+    Private Sub SetPictureImage(ByVal pb As PictureBox, ByVal img As Image)
+        Dim old As Image = pb.Image
+        pb.Image = img
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
 End Class
