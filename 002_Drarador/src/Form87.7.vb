@@ -105,7 +105,7 @@ Partial Public Class Form87
     End Sub
     Private Sub Label126_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label126.Click
 
-        ' pth22 remembers the last chosen file, and the next dialog opens from there. When it is
+        ' pth22 remembers the folder of the last chosen file, and the next dialog opens there. When it is
         ' empty the dialog starts at "c:".
         If pth22 = "" Then
             pth22 = "c:"
@@ -120,10 +120,10 @@ Partial Public Class Form87
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
             ' Image.FromFile keeps the file open for as long as the image is in use.
-            PictureBox1.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox1, OpenFileDialog1.FileName)
 
         End If
 
@@ -144,9 +144,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok1 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox10.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox10, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -166,9 +166,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok2 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox9.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox9, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -188,9 +188,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok3 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox8.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox8, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -210,9 +210,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok4 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox7.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox7, OpenFileDialog1.FileName)
 
         End If
 
@@ -233,9 +233,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok5 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox2.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox2, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -255,9 +255,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok6 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox3.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox3, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -277,9 +277,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok7 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox4.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox4, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -299,9 +299,9 @@ Partial Public Class Form87
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             picok8 = (OpenFileDialog1.FileName)
-            pth22 = (OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
-            PictureBox5.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetSlotImage(PictureBox5, OpenFileDialog1.FileName)
 
         End If
     End Sub
@@ -312,14 +312,14 @@ Partial Public Class Form87
         ' pp1 is joined to the file name with no separator, so it must end with one. Setting picok
         ' to "n" marks this slot as holding the placeholder image.
         pht = pp1 & "dp1.png"
-        PictureBox1.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox1, pht)
         picok = "n"
 
     End Sub
 
     Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
         pht = pp1 & "dp1.png"
-        PictureBox10.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox10, pht)
         picok1 = "n"
 
     End Sub
@@ -327,7 +327,7 @@ Partial Public Class Form87
     Private Sub Label113_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label113.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox9.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox9, pht)
         picok2 = "n"
 
     End Sub
@@ -335,7 +335,7 @@ Partial Public Class Form87
     Private Sub Label115_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label115.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox8.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox8, pht)
         picok3 = "n"
 
 
@@ -344,7 +344,7 @@ Partial Public Class Form87
     Private Sub Label117_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label117.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox7.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox7, pht)
         picok4 = "n"
 
 
@@ -353,7 +353,7 @@ Partial Public Class Form87
     Private Sub Label130_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label130.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox2.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox2, pht)
         picok5 = "n"
 
 
@@ -362,7 +362,7 @@ Partial Public Class Form87
     Private Sub Label132_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label132.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox3.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox3, pht)
         picok6 = "n"
 
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class Form87
     Private Sub Label134_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label134.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox4.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox4, pht)
         picok7 = "n"
 
 
@@ -379,7 +379,7 @@ Partial Public Class Form87
     Private Sub Label136_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label136.Click
 
         pht = pp1 & "dp1.png"
-        PictureBox5.Image = System.Drawing.Image.FromFile(pht)
+        SetSlotImage(PictureBox5, pht)
         picok8 = "n"
     End Sub
 
@@ -544,6 +544,7 @@ Partial Public Class Form87
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2290")
+            Throw
 
         Finally
             oCmd.Connection.Close()
@@ -588,9 +589,9 @@ Partial Public Class Form87
             t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         ElseIf RadioButton42.Checked = True Then
             ' Here the interest base is the rest after the down payment, but the total still adds
-            ' Label6. Label141 still holds the value derived from the previous total, because it
-            ' is updated only after Label140 changes below.
-            t1 = Val(Label141.Text) * (Val(TextBox4.Text) / 100) / 12
+            ' Label6. The rest is taken from the price and the down payment, because Label141
+            ' holds the value derived from the previous total.
+            t1 = (Val(Label6.Text) - Val(TextBox99.Text.Trim())) * (Val(TextBox4.Text) / 100) / 12
             t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         End If
         ' If neither option is checked, t2 stays 0. The "####" format turns 0 into empty text, and
@@ -616,7 +617,7 @@ Partial Public Class Form87
                 t1 = Val(Label6.Text) * (Val(TextBox4.Text) / 100) / 12
                 t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
             ElseIf RadioButton42.Checked = True Then
-                t1 = Val(Label141.Text) * (Val(TextBox4.Text) / 100) / 12
+                t1 = (Val(Label6.Text) - Val(TextBox99.Text.Trim())) * (Val(TextBox4.Text) / 100) / 12
                 t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
             End If
             Label140.Text = Format(t2, "####")
@@ -646,11 +647,11 @@ Partial Public Class Form87
         Dim t1, t2 As Decimal
         If RadioButton41.Checked = True Then
             t1 = Val(Label6.Text) * (Val(TextBox4.Text) / 100) / 12
-            ' In this handler the term comes from TextBox98, not TextBox3.
-            t2 = (t1 * Val(TextBox98.Text)) + Val(Label6.Text)
+            ' The term comes from TextBox3, as in the other handlers.
+            t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         ElseIf RadioButton42.Checked = True Then
-            t1 = Val(Label141.Text) * (Val(TextBox4.Text) / 100) / 12
-            t2 = (t1 * Val(TextBox98.Text)) + Val(Label6.Text)
+            t1 = (Val(Label6.Text) - Val(TextBox99.Text.Trim())) * (Val(TextBox4.Text) / 100) / 12
+            t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         End If
         Label140.Text = Format(t2, "####")
     End Sub
@@ -660,10 +661,10 @@ Partial Public Class Form87
 
         If RadioButton41.Checked = True Then
             t1 = Val(Label6.Text) * (Val(TextBox4.Text) / 100) / 12
-            t2 = (t1 * Val(TextBox98.Text)) + Val(Label6.Text)
+            t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         ElseIf RadioButton42.Checked = True Then
-            t1 = Val(Label141.Text) * (Val(TextBox4.Text) / 100) / 12
-            t2 = (t1 * Val(TextBox98.Text)) + Val(Label6.Text)
+            t1 = (Val(Label6.Text) - Val(TextBox99.Text.Trim())) * (Val(TextBox4.Text) / 100) / 12
+            t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
 
         End If
         Label140.Text = Format(t2, "####")
@@ -683,7 +684,7 @@ Partial Public Class Form87
             t1 = Val(Label6.Text) * (Val(TextBox4.Text) / 100) / 12
             t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         ElseIf RadioButton42.Checked = True Then
-            t1 = Val(Label141.Text) * (Val(TextBox4.Text) / 100) / 12
+            t1 = (Val(Label6.Text) - Val(TextBox99.Text.Trim())) * (Val(TextBox4.Text) / 100) / 12
             t2 = (t1 * Val(TextBox3.Text)) + Val(Label6.Text)
         End If
         Label140.Text = Format(t2, "####")
@@ -692,5 +693,14 @@ Partial Public Class Form87
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
 
+    End Sub
+
+    Private Sub SetSlotImage(ByVal pb As System.Windows.Forms.PictureBox, ByVal path As String)
+        Dim old As System.Drawing.Image = pb.Image
+        pb.Image = System.Drawing.Image.FromFile(path)
+        If old IsNot Nothing Then
+            If PictureBox11.Image Is old Then PictureBox11.Image = pb.Image
+            old.Dispose()
+        End If
     End Sub
 End Class
