@@ -51,38 +51,38 @@ Partial Public Class Form88
             ' text, and text only orders like a number when both sides are the same width. For
             ' example, 250 is below 999 and becomes "0000000250". Values of ten digits or more are
             ' left as they are.
-            If a4 < 9 Then
+            If a4 <= 9 Then
 
                 a4 = "000000000" & a4
-            ElseIf a4 < 99 Then
+            ElseIf a4 <= 99 Then
 
                 a4 = "00000000" & a4
 
-            ElseIf a4 < 999 Then
+            ElseIf a4 <= 999 Then
 
                 a4 = "0000000" & a4
 
-            ElseIf a4 < 9999 Then
+            ElseIf a4 <= 9999 Then
 
                 a4 = "000000" & a4
 
-            ElseIf a4 < 99999 Then
+            ElseIf a4 <= 99999 Then
 
                 a4 = "00000" & a4
 
-            ElseIf a4 < 999999 Then
+            ElseIf a4 <= 999999 Then
 
                 a4 = "0000" & a4
 
-            ElseIf a4 < 9999999 Then
+            ElseIf a4 <= 9999999 Then
 
                 a4 = "000" & a4
 
-            ElseIf a4 < 99999999 Then
+            ElseIf a4 <= 99999999 Then
 
                 a4 = "00" & a4
 
-            ElseIf a4 < 999999999 Then
+            ElseIf a4 <= 999999999 Then
 
                 a4 = "0" & a4
 
@@ -95,38 +95,38 @@ Partial Public Class Form88
 
             ' Pads the maximum to the same ten-character width as the minimum. The default of
             ' 5000000000 already has ten digits and falls through to the Else unchanged.
-            If a_4 < 9 Then
+            If a_4 <= 9 Then
 
                 a_4 = "000000000" & a_4
-            ElseIf a_4 < 99 Then
+            ElseIf a_4 <= 99 Then
 
                 a_4 = "00000000" & a_4
 
-            ElseIf a_4 < 999 Then
+            ElseIf a_4 <= 999 Then
 
                 a_4 = "0000000" & a_4
 
-            ElseIf a_4 < 9999 Then
+            ElseIf a_4 <= 9999 Then
 
                 a_4 = "000000" & a_4
 
-            ElseIf a_4 < 99999 Then
+            ElseIf a_4 <= 99999 Then
 
                 a_4 = "00000" & a_4
 
-            ElseIf a_4 < 999999 Then
+            ElseIf a_4 <= 999999 Then
 
                 a_4 = "0000" & a_4
 
-            ElseIf a_4 < 9999999 Then
+            ElseIf a_4 <= 9999999 Then
 
                 a_4 = "000" & a_4
 
-            ElseIf a_4 < 99999999 Then
+            ElseIf a_4 <= 99999999 Then
 
                 a_4 = "00" & a_4
 
-            ElseIf a_4 < 999999999 Then
+            ElseIf a_4 <= 999999999 Then
 
                 a_4 = "0" & a_4
 
@@ -137,7 +137,7 @@ Partial Public Class Form88
             End If
 
             ' When ka7 is neither the sale value nor the rent value, no query is built here.
-            ' strSQL4 keeps whatever it last held.
+            ' The list is left empty.
             If ka7 = "بيع" Then
 
                 ' Listings marked as offered for rent or sale must appear in sale searches too, so
@@ -200,8 +200,8 @@ Partial Public Class Form88
 
                     ' Any combination not matched above, such as a later filter set while an
                     ' earlier one is blank, lands here. It keeps only the ka1 and price
-                    ' conditions.
-                    strSQL4 = "select * from qq1 where taa02 = '" & ka1 & "' and taa140 = '" & ka7 & "' and taa07 >= '" & a4 & "' and taa07 <= '" & a_4 & "' or taa02 = '" & ka1 & "' and taa140 = '" & ka8 & "' and taa07 >= '" & a4 & "' and taa07 <= '" & a_4 & "' order by taa07 "
+                    ' conditions, and an empty ka1 matches every location.
+                    strSQL4 = "select * from qq1 where (taa02 = '" & ka1 & "' or '" & ka1 & "' = '') and taa140 = '" & ka7 & "' and taa07 >= '" & a4 & "' and taa07 <= '" & a_4 & "' or (taa02 = '" & ka1 & "' or '" & ka1 & "' = '') and taa140 = '" & ka8 & "' and taa07 >= '" & a4 & "' and taa07 <= '" & a_4 & "' order by taa07 "
 
                 End If
 
@@ -567,6 +567,10 @@ Partial Public Class Form88
                     strSQL4 = "select * from qq1 where taa140 = '" & ka7 & "' or taa140 = '" & ka8 & "' order by taa07 "
 
                 End If
+
+            Else
+
+                Exit Sub
 
             End If
 
