@@ -128,23 +128,23 @@ Partial Public Class Form88
             nnb1 = TextBox91.Text.Trim
             ' nnb1 is a String, so each "<" compares it numerically, while "+" joins the zeros as
             ' text. For example, "4521" falls under 9999 and becomes "0000004521".
-            If nnb1 < 9 Then
+            If nnb1 <= 9 Then
                 snnb1 = "000000000" + nnb1
-            ElseIf nnb1 < 99 Then
+            ElseIf nnb1 <= 99 Then
                 snnb1 = "00000000" + nnb1
-            ElseIf nnb1 < 999 Then
+            ElseIf nnb1 <= 999 Then
                 snnb1 = "0000000" + nnb1
-            ElseIf nnb1 < 9999 Then
+            ElseIf nnb1 <= 9999 Then
                 snnb1 = "000000" + nnb1
-            ElseIf nnb1 < 99999 Then
+            ElseIf nnb1 <= 99999 Then
                 snnb1 = "00000" + nnb1
-            ElseIf nnb1 < 999999 Then
+            ElseIf nnb1 <= 999999 Then
                 snnb1 = "0000" + nnb1
-            ElseIf nnb1 < 9999999 Then
+            ElseIf nnb1 <= 9999999 Then
                 snnb1 = "000" + nnb1
-            ElseIf nnb1 < 99999999 Then
+            ElseIf nnb1 <= 99999999 Then
                 snnb1 = "00" + nnb1
-            ElseIf nnb1 < 999999999 Then
+            ElseIf nnb1 <= 999999999 Then
                 snnb1 = "0" + nnb1
             Else
                 snnb1 = nnb1
@@ -155,23 +155,23 @@ Partial Public Class Form88
             ' Val keeps only the leading number, so "37x" gives 37. That lands under 99 and
             ' becomes "0000000037". Empty or non-numeric text gives 0 and becomes "0000000000".
             ARnb = Val(TextBox16.Text.Trim)
-            If ARnb < 9 Then
+            If ARnb <= 9 Then
                 ARsnnb = "000000000" + ARnb
-            ElseIf ARnb < 99 Then
+            ElseIf ARnb <= 99 Then
                 ARsnnb = "00000000" + ARnb
-            ElseIf ARnb < 999 Then
+            ElseIf ARnb <= 999 Then
                 ARsnnb = "0000000" + ARnb
-            ElseIf ARnb < 9999 Then
+            ElseIf ARnb <= 9999 Then
                 ARsnnb = "000000" + ARnb
-            ElseIf ARnb < 99999 Then
+            ElseIf ARnb <= 99999 Then
                 ARsnnb = "00000" + ARnb
-            ElseIf ARnb < 999999 Then
+            ElseIf ARnb <= 999999 Then
                 ARsnnb = "0000" + ARnb
-            ElseIf ARnb < 9999999 Then
+            ElseIf ARnb <= 9999999 Then
                 ARsnnb = "000" + ARnb
-            ElseIf ARnb < 99999999 Then
+            ElseIf ARnb <= 99999999 Then
                 ARsnnb = "00" + ARnb
-            ElseIf ARnb < 999999999 Then
+            ElseIf ARnb <= 999999999 Then
                 ARsnnb = "0" + ARnb
             Else
                 ARsnnb = ARnb
@@ -182,23 +182,23 @@ Partial Public Class Form88
             ' Same rule as AR. Val of the text is compared numerically and the zeros are joined as
             ' text, so 512 becomes "0000000512".
             QMnb = Val(TextBox79.Text.Trim)
-            If QMnb < 9 Then
+            If QMnb <= 9 Then
                 QMsnnb = "000000000" + QMnb
-            ElseIf QMnb < 99 Then
+            ElseIf QMnb <= 99 Then
                 QMsnnb = "00000000" + QMnb
-            ElseIf QMnb < 999 Then
+            ElseIf QMnb <= 999 Then
                 QMsnnb = "0000000" + QMnb
-            ElseIf QMnb < 9999 Then
+            ElseIf QMnb <= 9999 Then
                 QMsnnb = "000000" + QMnb
-            ElseIf QMnb < 99999 Then
+            ElseIf QMnb <= 99999 Then
                 QMsnnb = "00000" + QMnb
-            ElseIf QMnb < 999999 Then
+            ElseIf QMnb <= 999999 Then
                 QMsnnb = "0000" + QMnb
-            ElseIf QMnb < 9999999 Then
+            ElseIf QMnb <= 9999999 Then
                 QMsnnb = "000" + QMnb
-            ElseIf QMnb < 99999999 Then
+            ElseIf QMnb <= 99999999 Then
                 QMsnnb = "00" + QMnb
-            ElseIf QMnb < 999999999 Then
+            ElseIf QMnb <= 999999999 Then
                 QMsnnb = "0" + QMnb
             Else
                 QMsnnb = QMnb
@@ -208,23 +208,23 @@ Partial Public Class Form88
             Dim MOnb, MOsnnb As String
             ' Same rule as AR and QM. Empty text gives "0000000000".
             MOnb = Val(TextBox80.Text.Trim)
-            If MOnb < 9 Then
+            If MOnb <= 9 Then
                 MOsnnb = "000000000" + MOnb
-            ElseIf MOnb < 99 Then
+            ElseIf MOnb <= 99 Then
                 MOsnnb = "00000000" + MOnb
-            ElseIf MOnb < 999 Then
+            ElseIf MOnb <= 999 Then
                 MOsnnb = "0000000" + MOnb
-            ElseIf MOnb < 9999 Then
+            ElseIf MOnb <= 9999 Then
                 MOsnnb = "000000" + MOnb
-            ElseIf MOnb < 99999 Then
+            ElseIf MOnb <= 99999 Then
                 MOsnnb = "00000" + MOnb
-            ElseIf MOnb < 999999 Then
+            ElseIf MOnb <= 999999 Then
                 MOsnnb = "0000" + MOnb
-            ElseIf MOnb < 9999999 Then
+            ElseIf MOnb <= 9999999 Then
                 MOsnnb = "000" + MOnb
-            ElseIf MOnb < 99999999 Then
+            ElseIf MOnb <= 99999999 Then
                 MOsnnb = "00" + MOnb
-            ElseIf MOnb < 999999999 Then
+            ElseIf MOnb <= 999999999 Then
                 MOsnnb = "0" + MOnb
             Else
                 MOsnnb = MOnb
@@ -235,23 +235,23 @@ Partial Public Class Form88
             ' Same rule as the three values above. 123456 falls under 999999 and becomes
             ' "0000123456".
             DAnb = Val(TextBox81.Text.Trim)
-            If DAnb < 9 Then
+            If DAnb <= 9 Then
                 DAsnnb = "000000000" + DAnb
-            ElseIf DAnb < 99 Then
+            ElseIf DAnb <= 99 Then
                 DAsnnb = "00000000" + DAnb
-            ElseIf DAnb < 999 Then
+            ElseIf DAnb <= 999 Then
                 DAsnnb = "0000000" + DAnb
-            ElseIf DAnb < 9999 Then
+            ElseIf DAnb <= 9999 Then
                 DAsnnb = "000000" + DAnb
-            ElseIf DAnb < 99999 Then
+            ElseIf DAnb <= 99999 Then
                 DAsnnb = "00000" + DAnb
-            ElseIf DAnb < 999999 Then
+            ElseIf DAnb <= 999999 Then
                 DAsnnb = "0000" + DAnb
-            ElseIf DAnb < 9999999 Then
+            ElseIf DAnb <= 9999999 Then
                 DAsnnb = "000" + DAnb
-            ElseIf DAnb < 99999999 Then
+            ElseIf DAnb <= 99999999 Then
                 DAsnnb = "00" + DAnb
-            ElseIf DAnb < 999999999 Then
+            ElseIf DAnb <= 999999999 Then
                 DAsnnb = "0" + DAnb
             Else
                 DAsnnb = DAnb
