@@ -202,12 +202,12 @@ Partial Public Class Form88
             ' picok keeps the path of the picture shown in PictureBox1, and picok1 keeps the one
             ' shown in PictureBox10.
             picok = OpenFileDialog1.FileName()
-            ' pth22 holds the full path of the last picked file and becomes the starting point of
+            ' pth22 holds the folder of the last picked file and becomes the starting point of
             ' the next dialog. Label11_Click shares it.
-            pth22 = OpenFileDialog1.FileName()
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName())
             ' Image.FromFile keeps the file open while the image lives, so the chosen file stays
             ' locked until the image is disposed.
-            PictureBox1.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            SetPicture(PictureBox1, OpenFileDialog1.FileName)
 
         End If
 
@@ -224,8 +224,8 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok1 = OpenFileDialog1.FileName()
-            pth22 = OpenFileDialog1.FileName()
-            PictureBox10.Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName())
+            SetPicture(PictureBox10, OpenFileDialog1.FileName)
 
         End If
     End Sub
