@@ -54,10 +54,9 @@ Partial Public Class Form88
                 End If
             ElseIf picok <> "B" Then
                 txtx = 1
-                ' Deleting first leaves at most one row per key and slot once the insert below
-                ' runs. Because the delete comes before the file is opened, a file that cannot be
-                ' read leaves the slot with no row.
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
+                ' Deleting before the insert leaves at most one row per key and slot once the insert
+                ' runs. Because the delete comes after the file is read, a file that cannot be
+                ' read leaves the stored photo in place.
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok
@@ -67,6 +66,7 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 ' Size is set to the byte count so the whole array is sent as varbinary.
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
@@ -74,8 +74,11 @@ Partial Public Class Form88
                 ' cn is shared by all nine slots, so it is closed after each insert. Opening an
                 ' already open connection throws.
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok1 = "n" Then
                 txtx = 10
@@ -91,7 +94,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok1 <> "B" Then
                 txtx = 10
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok1
@@ -99,12 +101,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok2 = "n" Then
                 txtx = 9
@@ -120,7 +126,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok2 <> "B" Then
                 txtx = 9
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok2
@@ -128,12 +133,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok3 = "n" Then
                 txtx = 8
@@ -149,7 +158,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok3 <> "B" Then
                 txtx = 8
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok3
@@ -157,12 +165,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok4 = "n" Then
                 txtx = 7
@@ -178,7 +190,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok4 <> "B" Then
                 txtx = 7
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok4
@@ -186,12 +197,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok5 = "n" Then
                 txtx = 2
@@ -207,7 +222,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok5 <> "B" Then
                 txtx = 2
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok5
@@ -215,12 +229,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok6 = "n" Then
                 txtx = 3
@@ -236,7 +254,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok6 <> "B" Then
                 txtx = 3
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok6
@@ -244,12 +261,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok7 = "n" Then
                 txtx = 4
@@ -265,7 +286,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok7 <> "B" Then
                 txtx = 4
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok7
@@ -273,12 +293,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
             If picok8 = "n" Then
                 txtx = 5
@@ -294,7 +318,6 @@ Partial Public Class Form88
                 End If
             ElseIf picok8 <> "B" Then
                 txtx = 5
-                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO pq1 (photo,txt,txtx) VALUES (@photo,@txt,'" & txtx & "')", cn)
 
                 Dim picFile As String = picok8
@@ -302,12 +325,16 @@ Partial Public Class Form88
                 Dim picBytes(fs.Length - 1) As Byte
                 fs.Read(picBytes, 0, picBytes.Length)
                 fs.Close()
+                delet_record1("pq1", "txt", Label8.Text, "txtx", txtx)
                 Dim prm As SqlParameter = New SqlParameter("@photo", SqlDbType.VarBinary, picBytes.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, picBytes)
                 cmd.Parameters.Add(prm)
                 cmd.Parameters.AddWithValue("@txt", Label8.Text)
                 cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cn.Close()
+                End Try
             End If
         Catch ex As Exception
             ' Each routine uses its own caption tag, so the message shows which one failed.
@@ -406,7 +433,7 @@ Partial Public Class Form88
     ''' here. Nothing is written to the database until pr_photo runs.
     ''' </summary>
     Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label13.Click
-        ' pth22 carries the last chosen path across all slot dialogs. VB compares Nothing equal to
+        ' pth22 carries the last chosen folder across all slot dialogs. VB compares Nothing equal to
         ' "", so an empty or unset value falls back to c:.
         If pth22 = "" Then
             pth22 = "c:"
@@ -418,8 +445,8 @@ Partial Public Class Form88
         ' On Cancel the slot keeps its previous value.
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             picok2 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox9.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetPicture(PictureBox9, OpenFileDialog1.FileName)
         End If
     End Sub
     ''' <summary>
@@ -434,8 +461,8 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             picok3 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox8.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetPicture(PictureBox8, OpenFileDialog1.FileName)
         End If
     End Sub
     ''' <summary>
@@ -450,8 +477,8 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             picok4 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox7.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetPicture(PictureBox7, OpenFileDialog1.FileName)
         End If
     End Sub
     ''' <summary>
@@ -466,8 +493,8 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             picok5 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox2.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetPicture(PictureBox2, OpenFileDialog1.FileName)
         End If
     End Sub
     ''' <summary>
@@ -482,8 +509,8 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             picok6 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox3.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetPicture(PictureBox3, OpenFileDialog1.FileName)
         End If
     End Sub
 End Class
