@@ -16,9 +16,9 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             picok7 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
             ' Image.FromFile keeps the file locked until the image is disposed.
-            PictureBox4.Image = Image.FromFile(OpenFileDialog1.FileName)
+            SetPicture(PictureBox4, OpenFileDialog1.FileName)
         End If
 
     End Sub
@@ -30,8 +30,8 @@ Partial Public Class Form88
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             picok8 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox5.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetPicture(PictureBox5, OpenFileDialog1.FileName)
         End If
     End Sub
 
@@ -39,56 +39,56 @@ Partial Public Class Form88
 
         ' The default picture is dp1.png inside the pp1 folder.
         pht = pp1 & "dp1.png"
-        PictureBox1.Image = Image.FromFile(pht)
+        SetPicture(PictureBox1, pht)
         picok = "n"
 
     End Sub
 
     Private Sub Label12_Click(sender As Object, e As EventArgs) Handles Label12.Click
         pht = pp1 & "dp1.png"
-        PictureBox10.Image = Image.FromFile(pht)
+        SetPicture(PictureBox10, pht)
         picok1 = "n"
     End Sub
 
     Private Sub Label113_Click(sender As Object, e As EventArgs) Handles Label113.Click
         pht = pp1 & "dp1.png"
-        PictureBox9.Image = Image.FromFile(pht)
+        SetPicture(PictureBox9, pht)
         picok2 = "n"
     End Sub
 
     Private Sub Label115_Click(sender As Object, e As EventArgs) Handles Label115.Click
         pht = pp1 & "dp1.png"
-        PictureBox8.Image = Image.FromFile(pht)
+        SetPicture(PictureBox8, pht)
         picok3 = "n"
     End Sub
 
     Private Sub Label117_Click(sender As Object, e As EventArgs) Handles Label117.Click
         pht = pp1 & "dp1.png"
-        PictureBox7.Image = Image.FromFile(pht)
+        SetPicture(PictureBox7, pht)
         picok4 = "n"
     End Sub
 
     Private Sub Label130_Click(sender As Object, e As EventArgs) Handles Label130.Click
         pht = pp1 & "dp1.png"
-        PictureBox2.Image = Image.FromFile(pht)
+        SetPicture(PictureBox2, pht)
         picok5 = "n"
     End Sub
 
     Private Sub Label132_Click(sender As Object, e As EventArgs) Handles Label132.Click
         pht = pp1 & "dp1.png"
-        PictureBox3.Image = Image.FromFile(pht)
+        SetPicture(PictureBox3, pht)
         picok6 = "n"
     End Sub
 
     Private Sub Label134_Click(sender As Object, e As EventArgs) Handles Label134.Click
         pht = pp1 & "dp1.png"
-        PictureBox4.Image = Image.FromFile(pht)
+        SetPicture(PictureBox4, pht)
         picok7 = "n"
     End Sub
 
     Private Sub Label136_Click(sender As Object, e As EventArgs) Handles Label136.Click
         pht = pp1 & "dp1.png"
-        PictureBox5.Image = Image.FromFile(pht)
+        SetPicture(PictureBox5, pht)
         picok8 = "n"
     End Sub
 
@@ -126,6 +126,19 @@ Partial Public Class Form88
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2308")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the picture file in the box and disposes the image it replaces. The large box
+    ''' (PictureBox11) takes the new image when it was showing the replaced one.
+    ''' </summary>
+    Private Sub SetPicture(box As PictureBox, path As String)
+        Dim old As Image = box.Image
+        box.Image = Image.FromFile(path)
+        If old IsNot Nothing Then
+            If PictureBox11.Image Is old Then PictureBox11.Image = box.Image
+            old.Dispose()
+        End If
     End Sub
 
 
