@@ -71,15 +71,15 @@ Partial Public Class Form88
                 ' Every picture box is reset to the default image before any photos load. Without
                 ' this, a slot with no stored photo would keep the previous record's picture.
                 pht = pp1 & "dp1.png"
-                PictureBox1.Image = Image.FromFile(pht)
-                PictureBox2.Image = Image.FromFile(pht)
-                PictureBox3.Image = Image.FromFile(pht)
-                PictureBox4.Image = Image.FromFile(pht)
-                PictureBox5.Image = Image.FromFile(pht)
-                PictureBox7.Image = Image.FromFile(pht)
-                PictureBox8.Image = Image.FromFile(pht)
-                PictureBox9.Image = Image.FromFile(pht)
-                PictureBox10.Image = Image.FromFile(pht)
+                SetPicture(PictureBox1, pht)
+                SetPicture(PictureBox2, pht)
+                SetPicture(PictureBox3, pht)
+                SetPicture(PictureBox4, pht)
+                SetPicture(PictureBox5, pht)
+                SetPicture(PictureBox7, pht)
+                SetPicture(PictureBox8, pht)
+                SetPicture(PictureBox9, pht)
+                SetPicture(PictureBox10, pht)
                 ' PictureBox11 is emptied rather than given the default image.
                 PictureBox11.Image = Nothing
                 Dim tx As String
