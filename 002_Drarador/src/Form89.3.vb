@@ -48,6 +48,10 @@ Partial Public Class Form89
     Dim picok As String
     Dim dtt2 As String
     ''' <summary>
+    ''' True when the last delet_record1 call ran its delete without an exception.
+    ''' </summary>
+    Dim delet_ok As Boolean
+    ''' <summary>
     ''' Writes the nine picture slots for the record named in ToolStripTextBox1, keyed by txt and
     ''' the slot number in txtx. All slots share one Try, so an exception in any slot shows the
     ''' message and skips the slots after it, while slots already done stay written. Nothing runs in
@@ -55,12 +59,13 @@ Partial Public Class Form89
     ''' </summary>
     Public Sub pr_photo()
         'Save photo in database
+        Dim myConnection5 As SqlConnection = Nothing
         Try
             Dim photok As Integer
 
             ' Used only for the inserts. Deletes go through delet_record1 on oCmd.Connection, so
             ' each delete and its insert commit separately.
-            Dim myConnection5 As SqlConnection = New SqlConnection(CSUD)
+            myConnection5 = New SqlConnection(CSUD)
 
             Dim mySqlCommand6 As SqlCommand
             Dim strImage As String
@@ -85,14 +90,11 @@ Partial Public Class Form89
 
             ElseIf picok <> "B" Then
                 ' Replace: any existing row for the slot is deleted, then the file's bytes are
-                ' inserted, so this code leaves one row per slot. The delete runs before the file
-                ' is opened, so a missing or unreadable path leaves the slot empty. A picok of
+                ' inserted, so this code leaves one row per slot. The file is read before the
+                ' delete, so a missing or unreadable path leaves the stored photo in place. A picok of
                 ' Nothing or an empty string also lands here, and the FileStream constructor
                 ' throws.
                 photok = 1
-                ' photok is an Integer passed to a String parameter, so it travels as text, e.g. 1
-                ' becomes "1".
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok
@@ -102,6 +104,10 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                ' photok is an Integer passed to a String parameter, so it travels as text, e.g. 1
+                ' becomes "1".
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 ' The size is set to the array length so the whole image is sent as VarBinary.
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
@@ -135,7 +141,6 @@ Partial Public Class Form89
 
             ElseIf picok1 <> "B" Then
                 photok = 10
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok1
@@ -143,6 +148,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -172,7 +179,6 @@ Partial Public Class Form89
 
             ElseIf picok2 <> "B" Then
                 photok = 9
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok2
@@ -180,6 +186,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -210,7 +218,6 @@ Partial Public Class Form89
 
             ElseIf picok3 <> "B" Then
                 photok = 8
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok3
@@ -218,6 +225,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -248,7 +257,6 @@ Partial Public Class Form89
 
             ElseIf picok4 <> "B" Then
                 photok = 7
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok4
@@ -256,6 +264,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -286,7 +296,6 @@ Partial Public Class Form89
 
             ElseIf picok5 <> "B" Then
                 photok = 2
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok5
@@ -294,6 +303,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -323,7 +334,6 @@ Partial Public Class Form89
 
             ElseIf picok6 <> "B" Then
                 photok = 3
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok6
@@ -331,6 +341,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -360,7 +372,6 @@ Partial Public Class Form89
 
             ElseIf picok7 <> "B" Then
                 photok = 4
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok7
@@ -368,6 +379,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -397,7 +410,6 @@ Partial Public Class Form89
 
             ElseIf picok8 <> "B" Then
                 photok = 5
-                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
                 mySqlCommand6 = New SqlCommand("INSERT INTO phta (photo,txt,txtx) VALUES (@photo,@txt,@txtx)", myConnection5)
 
                 strImage = picok8
@@ -405,6 +417,8 @@ Partial Public Class Form89
                 Dim arrImage(fsImage.Length - 1) As Byte
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
+                delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
+                If Not delet_ok Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -419,6 +433,8 @@ Partial Public Class Form89
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2287")
+        Finally
+            If myConnection5 IsNot Nothing Then myConnection5.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -435,11 +451,13 @@ Partial Public Class Form89
         ocd.Parameters.AddWithValue("@t4", If(t4, ""))
         Try
             'open connection 
+            delet_ok = False
             oCmd.Connection.Open()
             ocd.ExecuteNonQuery()
+            delet_ok = True
         Catch ex As Exception
-            ' The error is shown and not rethrown, so callers such as pr_photo carry on to the
-            ' insert as if the delete had succeeded.
+            ' The error is shown and not rethrown; delet_ok stays False, so pr_photo stops
+            ' before its insert.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2414")
         Finally
             ' Closing in Finally releases oCmd.Connection even when the delete fails.
