@@ -38,8 +38,8 @@ Partial Public Class Form89
             data_adapter3.Fill(data_set3)
 
             ' If several rows share the number, the last one returned is the one updated. With no
-            ' match neither table is written, yet pr_photo and the success message below still
-            ' run.
+            ' match neither table is written and the method returns before pr_photo and the
+            ' success message below.
             kk3 = data_set3.Tables(0).Rows.Count - 1
             If kk3 >= 0 Then
                 data_row3 = data_set3.Tables(0).Rows(kk3)
@@ -50,7 +50,9 @@ Partial Public Class Form89
                 ' Old installment rows are removed first so the rewritten schedule replaces the
                 ' previous one instead of adding to it. They are matched on taa07 against t1 as
                 ' passed, while the new rows store the unpadded number nnb.
+                delet_failed = False
                 delet_record4("drarador003", "taa07", t1)
+                If delet_failed Then Exit Sub
                 insert_record003("drarador003", "", mtg, TextBox20.Text.Trim, 0, TextBox4.Text.Trim, TextBox12.Text.Trim, nnb, 0, 0, "الدفعة الأولى", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
                 ' The last ListView1 row is never written: with 13 rows, only rows 0 to 11 become
@@ -65,6 +67,8 @@ Partial Public Class Form89
                     insert_record003("drarador003", tkd, ntkd, ntkd3, 0, TextBox4.Text.Trim, TextBox12.Text.Trim, nnb, 0, 0, "القسط " & tkd, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 Next
 
+            Else
+                Exit Sub
             End If
 
             pr_photo()
@@ -98,9 +102,10 @@ Partial Public Class Form89
             str_insert.CommandText = sql
             str_insert.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown and not rethrown, so the caller cannot tell that the row was not
+            ' Errors are shown and then rethrown, so the caller can tell that the row was not
             ' written.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3192")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
@@ -141,7 +146,7 @@ Partial Public Class Form89
             End If
 
             ' The card row is written first, then the first payment, then the installments. Each
-            ' helper reports its own errors and returns, so a failed card insert does not stop the
+            ' helper reports its own errors and rethrows them, so a failed card insert stops the
             ' payment rows below.
             insert_record0031("drarador004", snnb, TextBox4.Text.Trim, ComboBox11.Text.Trim, mtg, TextBox14.Text, CDbl(TextBox20.Text.Trim), TextBox13.Text.Trim, TextBox22.Text.Trim, TextBox23.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, TextBox5.Text.Trim, TextBox52.Text.Trim, TextBox6.Text.Trim, TextBox12.Text.Trim, TextBox11.Text.Trim, TextBox10.Text.Trim, TextBox9.Text.Trim, TextBox8.Text.Trim, TextBox7.Text.Trim, TextBox1.Text.Trim, TextBox15.Text.Trim, TextBox16.Text.Trim, TextBox17.Text.Trim, TextBox18.Text.Trim, TextBox19.Text.Trim, TextBox21.Text.Trim, TextBox24.Text.Trim, TextBox31.Text.Trim, TextBox25.Text.Trim, TextBox26.Text.Trim, TextBox9.Text.Trim, TextBox27.Text.Trim, TextBox29.Text.Trim, TextBox28.Text.Trim, TextBox30.Text.Trim, TextBox32.Text.Trim, TextBox34.Text.Trim, TextBox36.Text.Trim, TextBox35.Text.Trim, TextBox33.Text.Trim, TextBox37.Text.Trim, dtt2, TextBox69.Text.Trim, TextBox70.Text.Trim, TextBox71.Text.Trim, TextBox39.Text.Trim, TextBox38.Text.Trim, TextBox40.Text.Trim, TextBox41.Text.Trim, TextBox42.Text.Trim, TextBox44.Text.Trim, TextBox50.Text.Trim, TextBox48.Text.Trim, TextBox49.Text.Trim, TextBox47.Text.Trim, TextBox46.Text.Trim, TextBox56.Text.Trim, TextBox53.Text.Trim, TextBox54.Text.Trim, TextBox55.Text.Trim, TextBox43.Text.Trim, TextBox45.Text.Trim, TextBox51.Text.Trim, TextBox63.Text.Trim, TextBox61.Text.Trim, TextBox62.Text.Trim, TextBox60.Text.Trim, TextBox59.Text.Trim, TextBox68.Text.Trim, TextBox65.Text.Trim, TextBox66.Text.Trim, TextBox67.Text.Trim, TextBox57.Text.Trim, TextBox58.Text.Trim, TextBox64.Text.Trim, TextBox72.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
@@ -214,6 +219,7 @@ Partial Public Class Form89
             cmd3.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2321")
+            Throw
         Finally
             oCmd.Connection.Close()
         End Try
