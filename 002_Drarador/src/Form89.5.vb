@@ -117,10 +117,9 @@ Partial Public Class Form89
                     End If
                     y200 = Format(hij.Value, "yyyy")
                     m200 = Format(hij.Value, "MM")
-                    date2 = y200 & "/" & m200 & "/" & dayy
-                    ' The start date's day is kept for every month. A day the target month lacks
-                    ' fails this conversion, and the partly built schedule stays with the A2332
-                    ' message.
+                    date2 = y200 & "/" & m200 & "/" & Format(Math.Min(CInt(dayy), Date.DaysInMonth(CInt(y200), CInt(m200))), "00")
+                    ' The start date's day is kept for every month, or the month's last day when
+                    ' the target month is shorter.
                     hij.Value = date2
                     dat = date2
                     item = ListView1.Items.Add(i)
@@ -388,15 +387,15 @@ Partial Public Class Form89
             TextBox7.Text = ""
             pht = pp1 & "dp1.png"
             ' A missing placeholder file throws here, after the text fields were already cleared.
-            PictureBox1.Image = Image.FromFile(pht)
-            PictureBox2.Image = Image.FromFile(pht)
-            PictureBox3.Image = Image.FromFile(pht)
-            PictureBox4.Image = Image.FromFile(pht)
-            PictureBox5.Image = Image.FromFile(pht)
-            PictureBox7.Image = Image.FromFile(pht)
-            PictureBox8.Image = Image.FromFile(pht)
-            PictureBox9.Image = Image.FromFile(pht)
-            PictureBox10.Image = Image.FromFile(pht)
+            SetPic(PictureBox1, Image.FromFile(pht))
+            SetPic(PictureBox2, Image.FromFile(pht))
+            SetPic(PictureBox3, Image.FromFile(pht))
+            SetPic(PictureBox4, Image.FromFile(pht))
+            SetPic(PictureBox5, Image.FromFile(pht))
+            SetPic(PictureBox7, Image.FromFile(pht))
+            SetPic(PictureBox8, Image.FromFile(pht))
+            SetPic(PictureBox9, Image.FromFile(pht))
+            SetPic(PictureBox10, Image.FromFile(pht))
             PictureBox11.Image = Nothing
             picok = "n"
             picok1 = "n"
@@ -413,6 +412,12 @@ Partial Public Class Form89
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2325")
         End Try
+    End Sub
+
+    Private Sub SetPic(ByVal pb As PictureBox, ByVal img As Image)
+        Dim old As Image = pb.Image
+        pb.Image = img
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     Private Sub Form89_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -475,14 +480,19 @@ Partial Public Class Form89
             Else
                 snnb = nnb
             End If
+            delet_failed = False
             Call delet_record4("drarador004", "taa01", snnb)
+            If delet_failed Then Exit Sub
             Call delet_record4("drarador003", "taa07", bba)
+            If delet_failed Then Exit Sub
             MsgBox("تم حذف البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
             ToolStripButton7_Click(sender, e)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2330")
         End Try
     End Sub
+    Private delet_failed As Boolean
+
     Sub delet_record4(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         oCmd = New SqlClient.SqlCommand
         oCmd.Connection = New SqlClient.SqlConnection(CSUD)
@@ -495,6 +505,7 @@ Partial Public Class Form89
             oCmd.Connection.Open()
             Con.ExecuteNonQuery()
         Catch ex As Exception
+            delet_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2331")
         Finally
             oCmd.Connection.Close()
