@@ -157,6 +157,7 @@ Partial Public Class Form89
                 ' Every slot is reset to the default picture before the stored photos are applied.
                 ' Without this, photos from the previous record would stay in slots this record
                 ' has no photo for. PictureBox11 is emptied rather than given the default.
+                ClearPics()
                 pht = pp1 & "dp1.png"
                 ' Image.FromFile keeps the file open while the image is in use. Each box gets its
                 ' own copy loaded from the same file.
@@ -553,6 +554,16 @@ Partial Public Class Form89
                 TextBox7.Text = ""
                 ' The default picture goes into the same slots as for a loaded record, and the
                 ' stored photos of the previous record are dropped.
+                ClearPics()
+                picok = "n"
+                picok1 = "n"
+                picok2 = "n"
+                picok3 = "n"
+                picok4 = "n"
+                picok5 = "n"
+                picok6 = "n"
+                picok7 = "n"
+                picok8 = "n"
                 pht = pp1 & "dp1.png"
                 PictureBox1.Image = Image.FromFile(pht)
                 PictureBox2.Image = Image.FromFile(pht)
@@ -575,5 +586,13 @@ Partial Public Class Form89
             Exit Sub
         End Try
 
+    End Sub
+
+    Private Sub ClearPics()
+        For Each pb As PictureBox In New PictureBox() {PictureBox1, PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox7, PictureBox8, PictureBox9, PictureBox10}
+            Dim old As Image = pb.Image
+            pb.Image = Nothing
+            If old IsNot Nothing Then old.Dispose()
+        Next
     End Sub
 End Class
