@@ -30,6 +30,17 @@ Partial Public Class Form89
 
     Public Sub coloring_rows_DataGridView(ByVal dgv As ListView)
     End Sub
+
+    Private Sub SetBoxImage(box As PictureBox, path As String)
+        Dim old As Image = box.Image
+        Using src As Image = Image.FromFile(path)
+            box.Image = New Bitmap(src)
+        End Using
+        If old IsNot Nothing Then
+            If PictureBox11.Image Is old Then PictureBox11.Image = box.Image
+            old.Dispose()
+        End If
+    End Sub
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Try
             ' The preview shows the same Image object as the small box, not a copy.
@@ -115,17 +126,16 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            ' Image.FromFile keeps the file open while the image lives, so the picked file stays
-            ' locked as long as the box shows it.
-            PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            ' The box gets a copy of the picked image, so the file is not held open.
+            SetBoxImage(PictureBox1, OpenFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub Label26_Click(sender As Object, e As EventArgs) Handles Label26.Click
         ' pp1 is joined with no separator, so it must already end in one for dp1.png to be found.
         pht = pp1 & "dp1.png"
-        PictureBox1.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox1, pht)
         picok = "n"
     End Sub
 
@@ -136,8 +146,8 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok1 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox10.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox10, OpenFileDialog1.FileName)
         End If
     End Sub
 
@@ -169,20 +179,20 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok2 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox9.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox9, OpenFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub Label23_Click(sender As Object, e As EventArgs) Handles Label23.Click
         pht = pp1 & "dp1.png"
-        PictureBox9.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox9, pht)
         picok2 = "n"
     End Sub
 
     Private Sub Label115_Click(sender As Object, e As EventArgs) Handles Label115.Click
         pht = pp1 & "dp1.png"
-        PictureBox8.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox8, pht)
         picok3 = "n"
     End Sub
 
@@ -193,8 +203,8 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok3 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox8.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox8, OpenFileDialog1.FileName)
         End If
     End Sub
 
@@ -205,14 +215,14 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok4 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox7.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox7, OpenFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub Label21_Click(sender As Object, e As EventArgs) Handles Label21.Click
         pht = pp1 & "dp1.png"
-        PictureBox7.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox7, pht)
         picok4 = "n"
     End Sub
 
@@ -223,14 +233,14 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok5 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox2.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox2, OpenFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub Label130_Click(sender As Object, e As EventArgs) Handles Label130.Click
         pht = pp1 & "dp1.png"
-        PictureBox2.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox2, pht)
         picok5 = "n"
     End Sub
 
@@ -241,20 +251,20 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok6 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox3.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox3, OpenFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub Label132_Click(sender As Object, e As EventArgs) Handles Label132.Click
         pht = pp1 & "dp1.png"
-        PictureBox3.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox3, pht)
         picok6 = "n"
     End Sub
 
     Private Sub Label134_Click(sender As Object, e As EventArgs) Handles Label134.Click
         pht = pp1 & "dp1.png"
-        PictureBox4.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox4, pht)
         picok7 = "n"
     End Sub
 
@@ -265,8 +275,8 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok7 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox4.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox4, OpenFileDialog1.FileName)
         End If
     End Sub
 
@@ -277,14 +287,14 @@ Partial Public Class Form89
         OpenFileDialog1.FilterIndex = 2
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             picok8 = OpenFileDialog1.FileName
-            pth22 = OpenFileDialog1.FileName
-            PictureBox5.Image = Image.FromFile(OpenFileDialog1.FileName)
+            pth22 = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            SetBoxImage(PictureBox5, OpenFileDialog1.FileName)
         End If
     End Sub
 
     Private Sub Label136_Click(sender As Object, e As EventArgs) Handles Label136.Click
         pht = pp1 & "dp1.png"
-        PictureBox5.Image = Image.FromFile(pht)
+        SetBoxImage(PictureBox5, pht)
         picok8 = "n"
     End Sub
 
