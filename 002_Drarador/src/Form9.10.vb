@@ -119,6 +119,7 @@ Partial Public Class Form9
                 Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(m_ConnectString)
 
                 cn.Open()
+                cn.Close()
 
 
                 data_adapter = New SqlClient.SqlDataAdapter(strSQL, m_ConnectString)    'Fill the dataadapter.
@@ -149,6 +150,7 @@ Partial Public Class Form9
 
                 Dim cn1 As SqlClient.SqlConnection = New SqlClient.SqlConnection(CSUD)
                 cn1.Open()
+                cn1.Close()
                 data_adapter2 = New SqlDataAdapter(table_name, CSUD)
                 data_set2 = New DataSet
                 data_adapter2.Fill(data_set2)
@@ -195,6 +197,7 @@ Partial Public Class Form9
                              m_OrderBy
                 Dim cn2 As SqlClient.SqlConnection = New SqlClient.SqlConnection(m_ConnectString)
                 cn2.Open()
+                cn2.Close()
                 Dim data_adapter1 As SqlDataAdapter = New SqlDataAdapter(strSQL, m_ConnectString)
                 data_adapter1.Fill(data_set1)
                 DisplayResults()
@@ -362,6 +365,7 @@ Partial Public Class Form9
                         m_OrderBy
             Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Close()
             data_adapter = New SqlDataAdapter(strSQL, m_ConnectString)
             data_set = New DataSet
             data_adapter.Fill(data_set)
@@ -475,7 +479,7 @@ Partial Public Class Form9
 
             Dim t As Decimal
 
-            If Label18.Text = 0 Then
+            If Val(Label18.Text) = 0 Then
                 t = -Val(Label17.Text)
             Else
                 t = Label18.Text
@@ -500,6 +504,7 @@ Partial Public Class Form9
             TextBox2.DataBindings.Clear()
             TextBox8.DataBindings.Clear()
             ComboBox19.DataBindings.Clear()
+            ComboBox3.DataBindings.Clear()
             DateTimePicker1.DataBindings.Clear()
             TextBox3.DataBindings.Clear()
 
