@@ -444,7 +444,7 @@ Partial Public Class Form9
     End Sub
 
     Private Sub Button14_Leave(sender As Object, e As EventArgs) Handles Button14.Leave
-        Label46_MouseMove(sender, Nothing)
+        Label29_MouseMove(sender, Nothing)
     End Sub
 
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
