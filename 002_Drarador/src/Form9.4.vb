@@ -92,6 +92,7 @@ Partial Public Class Form9
             'Read connection and populate data in the DataGrid
             Dim oConnection As New SqlClient.SqlConnection(m_ConnectString)
             oConnection.Open()
+            oConnection.Close()
 
             data_adapter = New SqlClient.SqlDataAdapter(strSQL, m_ConnectString)
             data_set = New DataSet()
@@ -137,7 +138,7 @@ Partial Public Class Form9
             '
             Try
                 Dim query1 As String = "select * from " & name1
-                Dim oConnection1 As New SqlClient.SqlConnection(CSUD)
+                Using oConnection1 As New SqlClient.SqlConnection(CSUD)
 
                 oConnection1.Open()
 
@@ -146,6 +147,7 @@ Partial Public Class Form9
                 If IsDBNull(oCheck.ExecuteScalar()) Then
                     Throw New ArgumentException(name1)
                 End If
+                End Using
 
                 Dim data_adapter1 As New SqlClient.SqlDataAdapter(query1, CSUD)
                 datas = New DataSet()
@@ -259,6 +261,7 @@ Partial Public Class Form9
             'Read connection and populate data in the DataGrid
             Dim oConnection2 As New SqlClient.SqlConnection(m_ConnectString)
             oConnection2.Open()
+            oConnection2.Close()
             Dim data_adapter_1 As New SqlClient.SqlDataAdapter(strSQL1, m_ConnectString)
             data_adapter_1.Fill(ds)
             DisplayResults()
@@ -358,7 +361,7 @@ Partial Public Class Form9
                 Label9.Text = Format(c, count) : Label10.Text = Format(d, count)
                 Dim b As Decimal
 
-                If CDbl(Label18.Text) = 0 Then
+                If Val(Label18.Text) = 0 Then
                     b = -Val(Label17.Text.Trim)
                 Else
                     b = CDec(Label18.Text.Trim)
@@ -385,6 +388,7 @@ Partial Public Class Form9
                 TextBox2.DataBindings.Clear()
                 TextBox8.DataBindings.Clear()
                 ComboBox19.DataBindings.Clear()
+                ComboBox3.DataBindings.Clear()
                 DateTimePicker1.DataBindings.Clear()
                 TextBox3.DataBindings.Clear()
                 Label17.DataBindings.Clear()
