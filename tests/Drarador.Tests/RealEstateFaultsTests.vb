@@ -270,6 +270,66 @@ Public Class RealEstateFaultsTests
                     End Sub)
     End Sub
 
+    ' Property cards (Form88): a sale card priced 99 is found by a sale search from 99 to 120, in its province and
+    ' with no province chosen (99 was stored and searched one zero short, so it fell outside the range; and a search
+    ' with no province listed nothing).
+    <Fact>
+    Public Sub ASaleSearchFindsACardPricedAtAnAllNinesAmount()
+        Dim f = program.MainForm()
+        WithCards(Sub(boxes)
+                      Dim p = CType(Opened("Form88", Sub() ProgramFixture.ClickMenu(f, "ButtonItem41")), Form88)
+                      For Each price In {"99", "150"}
+                          p.ToolStripButton1.PerformClick()
+                          p.ComboBox5.Text = "g3Province" : p.ComboBox7.Text = "g3City" : p.ComboBox8.Text = "g3CityDist"
+                          p.ComboBox4.Text = "شقة سكنية" : p.ComboBox11.SelectedItem = "بيع"
+                          p.TextBox52.Text = "g3Sale" & price : p.TextBox91.Text = price
+                          p.ToolStripButton2.PerformClick()
+                      Next
+                      p.Close()
+                      p = CType(Opened("Form88", Sub() ProgramFixture.ClickMenu(f, "ButtonItem41")), Form88)
+                      p.ComboBox15.SelectedItem = "بيع" : p.TextBox82.Text = "99" : p.TextBox83.Text = "120"
+                      Dim listed = Function() p.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(2).Text).ToList()
+                      p.ComboBox6.SelectedItem = "g3Province"
+                      p.buttonX11.PerformClick()
+                      Assert.Equal({"g3Sale99"}, listed())
+                      p.ComboBox6.SelectedIndex = -1
+                      p.buttonX11.PerformClick()
+                      Assert.Equal({"g3Sale99"}, listed())
+                  End Sub)
+    End Sub
+
+    ' Property cards (Form88): a card whose newly picked picture can no longer be read when it is saved keeps the
+    ' photo stored before (the photo was deleted before the file was opened).
+    <Fact>
+    Public Sub AnUnreadablePictureKeepsTheStoredPhoto()
+        Dim f = program.MainForm()
+        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), "g3Photo.png")
+        Using b As New Drawing.Bitmap(2, 2)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim slot = GetType(Form88).GetField("picok", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        WithCards(Sub(boxes)
+                      Dim p = CType(Opened("Form88", Sub() ProgramFixture.ClickMenu(f, "ButtonItem41")), Form88)
+                      p.ToolStripButton1.PerformClick()
+                      p.ComboBox5.Text = "g3Province" : p.ComboBox7.Text = "g3City" : p.ComboBox8.Text = "g3CityDist"
+                      p.ComboBox4.Text = "شقة سكنية" : p.ComboBox11.SelectedItem = "بيع" : p.TextBox52.Text = "g3Photographed"
+                      slot.SetValue(p, picture)
+                      p.ToolStripButton2.PerformClick()
+                      p.Close()
+                      p = CType(Opened("Form88", Sub() ProgramFixture.ClickMenu(f, "ButtonItem41")), Form88)
+                      p.ComboBox15.SelectedItem = "بيع"
+                      p.ComboBox6.SelectedItem = "g3Province"
+                      p.buttonX11.PerformClick()
+                      p.ListView1.Items.Cast(Of ListViewItem)().Single(Function(x) x.SubItems(2).Text = "g3Photographed").Selected = True
+                      Application.DoEvents()
+                      Dim card = p.Label8.Text
+                      Assert.Single(Rows("select * from pq1 where txt = '" & card & "' and txtx = '1'"))
+                      slot.SetValue(p, IO.Path.Combine(IO.Path.GetTempPath(), "g3Moved.png"))
+                      p.ToolStripButton2.PerformClick()
+                      Assert.Single(Rows("select * from pq1 where txt = '" & card & "' and txtx = '1'"))
+                  End Sub)
+    End Sub
+
     ' A lease typed into Form5 and saved: one payment, reminder a month before its end.
     Private Shared Sub Lease(c As Form5, tenant As String, start As Date, ending As Date)
         c.ComboBox1.Text = tenant & " owner" : c.ComboBox2.Text = tenant : c.TextBox5.Text = "12000"
@@ -295,6 +355,19 @@ Public Class RealEstateFaultsTests
             WithScreens(steps)
         Finally
             Rows("delete from drarador012")
+        End Try
+    End Sub
+
+    ' The steps on empty property card tables (qq1, pq1), emptied again after: the demo takes six cards at most
+    ' (c_dem1), and other tests add cards too.
+    Private Shared Sub WithCards(steps As Action(Of MessageBoxes))
+        Rows("delete from qq1")
+        Rows("delete from pq1")
+        Try
+            WithScreens(steps)
+        Finally
+            Rows("delete from qq1")
+            Rows("delete from pq1")
         End Try
     End Sub
 
