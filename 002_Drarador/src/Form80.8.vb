@@ -164,8 +164,8 @@ Partial Public Class Form80
 
             data_adapter35.Fill(data_set35)
             kk35 = data_set35.Tables(0).Rows.Count - 1
-            ' Runs only when bill5 has two or more rows.
-            If kk35 > 0 Then
+            ' Runs only when bill5 has one or more rows.
+            If kk35 >= 0 Then
                 For i35 As Integer = 0 To kk35
                     data_row35 = data_set35.Tables(0).Rows(i35)
                     va = Val(data_row35("bnumber"))
