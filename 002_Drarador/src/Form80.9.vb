@@ -59,6 +59,7 @@ Partial Public Class Form80
             Dim cp As Integer = DS.Tables(0).Rows.Count - 1
             Me.Focus()
             Dim abcrfx As Integer
+            Dim matchedRows(cr11) As Boolean
 
             abcrfx = -1
             For count1 As Integer = 0 To cp
@@ -74,12 +75,15 @@ Partial Public Class Form80
                     If CStr(DataGridView1.Rows(count2).Cells("Column7").Value) = codetrr Then
                         DataGridView1.Rows(count2).Cells("Column2").Value = 0
                         DataGridView1.Rows(count2).Cells("Column4").Value = costrr
-                        abcrfx += 1
+                        If Not matchedRows(count2) Then
+                            matchedRows(count2) = True
+                            abcrfx += 1
+                        End If
                     End If
                 Next
 
-                ' abcrfx starts at -1, so it reaches cr11 after cr11 + 1 matches. Duplicate codes
-                ' count every time, so reading can stop before every grid row has matched.
+                ' abcrfx starts at -1, so it reaches cr11 after cr11 + 1 matches. Each grid row
+                ' counts once, even when its code repeats in the spreadsheet.
                 If abcrfx = cr11 Then
                     Exit For
                 End If
