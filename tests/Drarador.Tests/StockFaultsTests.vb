@@ -292,6 +292,28 @@ Public Class StockFaultsTests
         Assert.Equal(5.0, Val(CStr(Moves(eraser).Single(Function(r) CStr(r("bkind")) = "أول مدة")("a_in"))))
     End Sub
 
+    ' Invoices > opening goods invoice (Form80): deleting a number that holds no invoice reports no deletion
+    ' ("تمت عملية الحذف بنجاح" showed though nothing was deleted).
+    <Fact>
+    Public Sub g8DeletingAnOpeningInvoiceThatIsNotThereReportsNoDeletion()
+        Dim f = Company()
+        Dim acc = {Account(f, "4204", "رأس المال ب42", "ميزانية"), Account(f, "4205", "بضاعة أول مدة ب42")}
+        Dim was = {mony, m_fm}
+        mony = acc(0) : m_fm = acc(1)
+        Try
+            WithScreens(Sub(boxes)
+                            Dim o = CType(Opened("Form80", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0408")), Form80)
+                            Dim shown = boxes.Texts.Count
+                            o.ToolStripTextBox1.Text = "98981"
+                            o.ToolStripButton3.PerformClick()
+                            Assert.True(boxes.Texts.Skip(shown).Contains("هل تريد حذف هذه الفاتورة ") AndAlso
+                                        Not boxes.Texts.Skip(shown).Contains("تمت عملية الحذف بنجاح"), String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            mony = was(0) : m_fm = was(1)
+        End Try
+    End Sub
+
     ' An item typed on the item page of the items directory as it opens (Form62, and Form231 the same) and
     ' saved without New is a trading item (mchek 1) in the units and factor New gives it (قطعة from Units definition, 1),
     ' and the directory's item tree loads again with no message.

@@ -248,6 +248,48 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Instalments > instalment card (Form89): a monthly plan starting on the 31st falls due on each shorter
+    ' month's last day (2026/02/28, 2026/03/31, 2026/04/30), with no message (the 31st of February stopped the
+    ' schedule with an error and left it empty).
+    <Fact>
+    Public Sub g8AMonthlyPlanFromThe31stFallsOnEachMonthsLastDay()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim card = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                        Dim shown = boxes.Texts.Count
+                        card.ComboBox11.Text = "شهري"
+                        card.DateTimePicker4.Value = New Date(2026, 1, 31)
+                        card.TextBox14.Text = "150" : card.TextBox20.Text = ""
+                        card.TextBox13.Text = "3"
+                        Raise(card.TabPage4, "OnEnter")
+                        Dim dates = card.ListView1.Items.Cast(Of ListViewItem)().Take(3).Select(Function(i) i.SubItems(1).Text).ToList()
+                        Assert.True(boxes.Texts.Count = shown AndAlso dates.SequenceEqual({"2026/02/28", "2026/03/31", "2026/04/30"}),
+                                    String.Join(" ", dates) & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Instalments > instalment card (Form89): a card shown in one window and deleted in another is not reported
+    ' as changed when the first window saves it (nothing was written, yet "تم تعديل البطاقة بنجاح" showed).
+    <Fact>
+    Public Sub g8ACardDeletedInAnotherWindowIsNotReportedAsChanged()
+        Dim f = Company()
+        Dim a = Account("3505")
+        WithScreens(Sub(boxes)
+                        Dim card = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                        card.TextBox4.Text = a : card.TextBox14.Text = "900"
+                        card.ToolStripButton2.PerformClick()
+                        card.ToolStripButton9.PerformClick()
+                        Dim other = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                        other.ToolStripButton9.PerformClick()
+                        other.ToolStripButton3.PerformClick()
+                        Dim shown = boxes.Texts.Count
+                        card.ToolStripButton2.PerformClick()
+                        Assert.True(boxes.Texts.Skip(shown).SequenceEqual({"هل تريد حفظ المعلومات بالتأكيد"}) AndAlso
+                                    Rows("select * from drarador004 where taa02 = '" & a & "'").Count = 0,
+                                    String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Directories > chart of accounts (Form113): the account kind captioned "حساب عميل أو مورد" saves an account
     ' that the purchase invoice (Form115) lists among its suppliers (Label1) and not among its cash boxes.
     <Fact>
