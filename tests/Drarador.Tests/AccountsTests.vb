@@ -126,6 +126,119 @@ Public Class AccountsTests
         Assert.Equal("RtHeadOffice", CStr(row("hamza4")))
     End Sub
 
+    ' Report texts (Form69): a report looked at for another user and then for the current one, saved for all users
+    ' (ToolStripButton1), then changed and saved for the current user (ToolStripButton2): the current user's row takes
+    ' the change and the other user's row keeps its own texts and name (the per-user save wrote into the row the
+    ' all-users save had looked up last, the other user's).
+    <Fact>
+    Public Sub AReportsTextsSavedForTheUserLeaveAnotherUsersRow()
+        Dim f = program.MainForm()
+        Const report = "تقرير معاملات"
+        AddRow("user_gaid", "uname=g4Second")
+        Try
+            WithScreens(Sub(boxes)
+                            Exec("delete from hamzatt where hamza1 = @r", "@r", report)
+                            Dim w = CType(Opened("Form69", Sub() Raise(f.PictureBox3, "OnDoubleClick", EventArgs.Empty)), Form69)
+                            w.ListBox2.SelectedItem = "g4Second"
+                            w.ListBox1.SelectedItem = report
+                            w.ListBox2.SelectedItem = ProgramFixture.User
+                            w.TextBox6.Text = "g4AllUsers"
+                            w.ToolStripButton1.PerformClick()
+                            w.TextBox6.Text = "g4OwnUser"
+                            w.ToolStripButton2.PerformClick()
+                        End Sub)
+            Dim saved = Rows("select * from hamzatt where hamza1 = N'" & report & "'")
+            Assert.Equal("g4OwnUser", CStr(saved.Single(Function(r) CStr(r("hamza15")) = ProgramFixture.User)("hamza4")))
+            Assert.Equal("g4AllUsers", CStr(saved.Single(Function(r) CStr(r("hamza15")) = "g4Second")("hamza4")))
+        Finally
+            Exec("delete from user_gaid where uname = @u", "@u", "g4Second")
+            Exec("delete from hamzatt where hamza15 = @u", "@u", "g4Second")
+        End Try
+    End Sub
+
+    ' Report texts (Form69): the point-of-sale invoice saved with no logo stores no logo, and opens again with no
+    ' message (an empty picture was stored, which the next opening could not read and asked to save the logo again).
+    <Fact>
+    Public Sub APointOfSaleInvoiceSavedWithNoLogoOpensAgain()
+        Dim f = program.MainForm()
+        Const pos = "فاتورة نقطة بيع"
+        Dim texts As List(Of String) = Nothing
+        WithScreens(Sub(boxes)
+                        Exec("delete from hamzaph where txt = @r", "@r", pos)
+                        Dim w = CType(Opened("Form69", Sub() Raise(f.PictureBox3, "OnDoubleClick", EventArgs.Empty)), Form69)
+                        w.ListBox2.SelectedItem = ProgramFixture.User
+                        w.ListBox4.SelectedItem = pos
+                        w.TextBox1.Text = "g4PosHead"
+                        w.ToolStripButton2.PerformClick()
+                        w.ListBox4.SelectedItem = "عرض سعر"
+                        boxes.Texts.Clear()
+                        w.ListBox4.SelectedItem = pos
+                        texts = boxes.Texts.ToList()
+                    End Sub)
+        Assert.Empty(Rows("select * from hamzaph where txt = N'" & pos & "'"))
+        Assert.Empty(texts)
+    End Sub
+
+    ' Report texts (Form69): an extra header picture chosen for an invoice that has no logo is saved (the save left
+    ' before the header picture when there was no logo).
+    <Fact>
+    Public Sub AHeaderPictureIsSavedWithoutALogo()
+        Dim f = program.MainForm()
+        Const invoice = "اذن صرف مالي"
+        Try
+            WithScreens(Sub(boxes)
+                            Exec("delete from hamzaph where txt = @r", "@r", invoice)
+                            Exec("delete from hamzaph1 where txt = @r", "@r", invoice)
+                            Dim w = CType(Opened("Form69", Sub() Raise(f.PictureBox3, "OnDoubleClick", EventArgs.Empty)), Form69)
+                            w.ListBox2.SelectedItem = ProgramFixture.User
+                            w.ListBox4.SelectedItem = invoice
+                            ' As PictureBox3's click shows the picture the user picks.
+                            w.PictureBox3.Image = New System.Drawing.Bitmap(4, 4)
+                            w.ToolStripButton2.PerformClick()
+                        End Sub)
+            Assert.Single(Rows("select * from hamzaph1 where txt = N'" & invoice & "'"))
+            Assert.Empty(Rows("select * from hamzaph where txt = N'" & invoice & "'"))
+        Finally
+            Exec("delete from hamzaph1 where txt = @r", "@r", invoice)
+        End Try
+    End Sub
+
+    ' Report texts (Form69): a report of the reports list chosen after an invoice that has a header picture shows no
+    ' header picture, and its save stores none (the invoice's picture stayed on the screen and was saved for it).
+    <Fact>
+    Public Sub AReportShowsNoHeaderPictureOfTheInvoiceBeforeIt()
+        Dim f = program.MainForm()
+        Const invoice = "اذن صرف مالي", report = "تقرير نقص مواد"
+        Dim shown As System.Drawing.Image = Nothing
+        Try
+            Exec("delete from hamzaph1 where txt = @r", "@r", invoice)
+            Exec("delete from hamzaph1 where txt = @r", "@r", report)
+            Using png As New IO.MemoryStream, cn As New SqlConnection(CSUD), cmd As New SqlCommand("insert into hamzaph1 (photo, txt) values (@p, @t)", cn)
+                Using b As New System.Drawing.Bitmap(4, 4)
+                    b.Save(png, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
+                cmd.Parameters.Add("@p", Data.SqlDbType.Image).Value = png.ToArray()
+                cmd.Parameters.AddWithValue("@t", invoice)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+            WithScreens(Sub(boxes)
+                            Dim w = CType(Opened("Form69", Sub() Raise(f.PictureBox3, "OnDoubleClick", EventArgs.Empty)), Form69)
+                            w.ListBox2.SelectedItem = ProgramFixture.User
+                            w.ListBox4.SelectedItem = invoice
+                            Assert.NotNull(w.PictureBox3.Image)
+                            w.ListBox1.SelectedItem = report
+                            shown = w.PictureBox3.Image
+                            w.ToolStripButton2.PerformClick()
+                        End Sub)
+            Assert.Null(shown)
+            Assert.Empty(Rows("select * from hamzaph1 where txt = N'" & report & "'"))
+        Finally
+            Exec("delete from hamzaph1 where txt = @r", "@r", invoice)
+            Exec("delete from hamzaph1 where txt = @r", "@r", report)
+        End Try
+    End Sub
+
     ' A user frozen in the users screen (Form212) is refused when the name is typed into the log-in box.
     <Fact>
     Public Sub AFrozenUserIsRefusedAtLogIn()
