@@ -138,13 +138,13 @@ Partial Public Class Form67
             String_printer = Val(data_row21.Item("bnumber"))
             Dim drawFont1 As New Font("Arial", 10, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
             Dim sf3 As New StringFormat
-            sf1.Alignment = StringAlignment.Far
+            sf3.Alignment = StringAlignment.Far
             g3.DrawString(String_printer, drawFont1, Brushes.Black, New RectangleF(40, amin, 19, 6), sf3)
 
             String_printer = ":رقم الفاتورة"
             Dim drawFont_1 As New Font("Arial", 10, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
             Dim sf_ As New StringFormat
-            sf1_.Alignment = StringAlignment.Far
+            sf_.Alignment = StringAlignment.Far
             g3.DrawString(String_printer, drawFont_1, Brushes.Black, New RectangleF(54, amin, 18, 6), sf_)
 
             amin = amin + 6
@@ -777,8 +777,8 @@ Partial Public Class Form67
                 datese_vat = Format(DateTimePicker1.Value, "yyyy/MM/dd")
 
                 ' The thresholds are tested in order and the first one not earlier than the date
-                ' wins. bas719, bas722, bas725 and bas728 must therefore be ascending for each
-                ' period to get its own rate.
+                ' wins. bas719, bas722 and bas725 must therefore be ascending for each period to
+                ' get its own rate; a date after bas725 takes the last rate, bas726.
                 If datese_vat <= bas719 Then
                     String_printer = "%ضريبة القيمة المضافة " & bas654
                 ElseIf datese_vat <= bas722 Then
@@ -787,7 +787,7 @@ Partial Public Class Form67
                 ElseIf datese_vat <= bas725 Then
                     String_printer = "%ضريبة القيمة المضافة " & bas723
 
-                ElseIf datese_vat <= bas728 Or datese_vat = bas728 Then
+                Else
                     String_printer = "%ضريبة القيمة المضافة " & bas726
                 End If
                 g3.DrawString(String_printer, drawFont2_, Brushes.Black, New RectangleF(p, y + 1, font_height1, font_height), sf7_)
