@@ -518,6 +518,13 @@ Partial Public Class Form67
                     End If
 
                     If bas202 = "1" Then
+                        If close_lan = "1" Then
+                            text_bill = "اجمالي"
+                        ElseIf close_lan = "2" Then
+                            text_bill = "ٍTotal"
+                        ElseIf close_lan = "3" Then
+                            text_bill = "اجمالي"
+                        End If
                         x_size = bas215
                         If bas204 = "1" Then
                             g.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(x_loc, row1, x_size, arr_hight * 2))
