@@ -699,7 +699,7 @@ Partial Public Class Form67
                     End If
                     width = CInt(bas211)
                     If bas204 = "1" Then
-                        gr.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(xp, k, width, yp + d_length))
+                        gr.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(xp, k, width, yp + yp + d_length))
                     End If
                     If bas234 = "1" Then
                         gr.DrawString(d, font1, Brushes.Black, New RectangleF(xp, k + 1, width, yp + d_length), strformat1)
@@ -726,7 +726,7 @@ Partial Public Class Form67
                     d = data_row21.Item("bill2")
                     width = CInt(bas209)
                     If bas204 = "1" Then
-                        gr.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(xp, k, width, yp + d_length))
+                        gr.DrawRectangle(New Pen(Color.Black, bas239), New Rectangle(xp, k, width, yp + yp + d_length))
                     End If
                     If bas234 = "1" Then
                         gr.DrawString(d, font1, Brushes.Black, New RectangleF(xp, k + 1, width, yp + d_length), strformat1)
