@@ -97,6 +97,7 @@ Partial Public Class Form67
                 blackboxGraph.DrawImage(img, logoX, logoY, logoWidthConstrain, logoHeightConstrain)
                 blackboxGraph.Dispose()
                 img.Dispose()
+                QRImage.Dispose()
                 Dim oldImage As Image = PictureBox9.Image
                 PictureBox9.Image = finalImg
                 If oldImage IsNot Nothing Then oldImage.Dispose()
@@ -144,7 +145,10 @@ Partial Public Class Form67
                     graph.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
                     graph.DrawImage(QRImage, 0, 0)
                 End Using
+                QRImage.Dispose()
+                Dim oldImage As Image = PictureBox9.Image
                 PictureBox9.Image = finalImg
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A5418")
@@ -262,7 +266,10 @@ Partial Public Class Form67
             blackboxGraph.DrawImage(img, logoX, logoY, logoWidthConstrain, logoHeightConstrain)
             blackboxGraph.Dispose()
             img.Dispose()
+            QRImage.Dispose()
+            Dim oldImage As Image = PictureBox9.Image
             PictureBox9.Image = finalImg
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A5351")
         End Try
