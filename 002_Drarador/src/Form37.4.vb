@@ -327,10 +327,9 @@ Partial Public Class Form37
                             End If
                         End If
                     End If
-                    ' bas650 = "1" prints a second copy by the same rules, with three exceptions.
-                    ' bas585 "2" always uses PrintDocument7 here. The delivery slip and kitchen
-                    ' ticket print only when bas16 is not 0. The ticket is triggered by "محلي" or
-                    ' "Dine in".
+                    ' bas650 = "1" prints a second copy by the same rules, with two exceptions.
+                    ' The delivery slip and kitchen ticket print only when bas16 is not 0. The
+                    ' ticket is triggered by "محلي" or "Dine in".
                     If bas650 = "1" Then
                         If bas238 = "1" Then
                             If bas16 = 0 Then
@@ -359,8 +358,13 @@ Partial Public Class Form37
                                         PrintDocument6.PrinterSettings.PrinterName = bas575
                                         PrintDocument6.Print()
                                     ElseIf bas585 = "2" Then
-                                        PrintDocument7.PrinterSettings.PrinterName = bas575
-                                        PrintDocument7.Print()
+                                        If bas653 = "1" Then
+                                            PrintDocument11.PrinterSettings.PrinterName = bas575
+                                            PrintDocument11.Print()
+                                        Else
+                                            PrintDocument7.PrinterSettings.PrinterName = bas575
+                                            PrintDocument7.Print()
+                                        End If
                                     End If
                                 End If
 
