@@ -360,11 +360,10 @@ Partial Public Class Form37
     Sub ClickButton7(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         Try
             My.Computer.Audio.Play(pp1 & "beep-08b.wav", AudioPlayMode.Background)
-            PanelEx2.Controls.Clear()
 
             ' ClickButton7 also handles clicks on the form itself. There the sender is not a
-            ' Button, so the cast fails and the handler leaves silently. PanelEx2 has already been
-            ' cleared by then.
+            ' Button, so the cast fails and the handler leaves silently, before PanelEx2 is
+            ' cleared.
             Try
                 Dim btn7 As Button = DirectCast(sender, Button)
                 b_name2 = btn7.Text
@@ -372,6 +371,7 @@ Partial Public Class Form37
 
                 Exit Sub
             End Try
+            PanelEx2.Controls.Clear()
             strSQL5 = "select * from libraa24 where taa02 = @taa02 order by taa02"
             data_adapter5 = New SqlDataAdapter(strSQL5, CSUD)
             data_adapter5.SelectCommand.Parameters.AddWithValue("@taa02", If(b_name2, ""))

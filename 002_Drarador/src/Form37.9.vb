@@ -6,11 +6,10 @@ Partial Public Class Form37
 
     ''' <summary>
     ''' Also wired to the form's own Click, so sender can be the form. The failed Button cast then
-    ''' exits silently, after the panel has already been cleared.
+    ''' exits silently, before the panel is cleared.
     ''' </summary>
     Public Sub ClickButton(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         Try
-            PanelEx2.Controls.Clear()
             Dim b6 As Button
             Try
                 b6 = CType(sender, Button)
@@ -20,6 +19,7 @@ Partial Public Class Form37
             Catch ex As Exception
                 Exit Sub
             End Try
+            PanelEx2.Controls.Clear()
             If b_name2 = "" Then Exit Sub
 
             strSQL4 = "select * from treetable1 where mname = @name or trem1 = @name order by mfraction asc"
@@ -217,7 +217,6 @@ Partial Public Class Form37
     ''' </summary>
     Public Sub ClickButton3(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         Try
-            PanelEx2.Controls.Clear()
             Dim b6 As Button
             Dim b_name1 As String
             Dim d6 As String
@@ -227,6 +226,7 @@ Partial Public Class Form37
             Catch ex As Exception
                 Exit Sub
             End Try
+            PanelEx2.Controls.Clear()
             If b_name1 = "" Or b_name2 = "" Then Exit Sub
 
             strSQL4 = "select * from treetable1 where mname = @name or trem1 = @name order by mfraction asc"
