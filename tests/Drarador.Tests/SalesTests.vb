@@ -456,6 +456,84 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' Point of sale (Form67): a bill whose receipt goes straight to a printer the system lacks (bas238 "1", bas575), so
+    ' that the print fails once the bill is saved, is not saved a second time when the user saves again through the
+    ' save menu item (the save label stays off after the failed print).
+    <Fact>
+    Public Sub APointOfSale67BillWhosePrintFailsIsNotSavedTwice()
+        Dim kept = {bas238, bas575, bas16, bas585, bas650, bas137, bas576, bas581, reselbox, bas653}
+        bas238 = "1" : bas575 = "g1 no such printer" : bas16 = "0" : bas585 = "" : bas650 = "" : bas137 = ""
+        bas576 = "1" : bas581 = "" : bas653 = "0" : bas652 = "67"
+        reselbox = CStr(Rows("select * from drarador026").First()("taa01"))
+        Try
+            Dim pos = CType(Open("Form67", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401")), Form67)
+            Assert.True(pos IsNot Nothing, String.Join(" // ", boxes.Texts))
+            Dim lines = Rows("select * from bill2 where bill31 = '1'").Count
+            pos.Add_new_item("B23S")
+            Application.DoEvents()
+            pos.TextBox5.Text = pos.Label13.Text
+            Raise(pos.TextBox5, "OnLeave")
+            Raise(pos.Label34, "OnClick")
+            Assert.True(Rows("select * from bill2 where bill31 = '1'").Count = lines + 1, "not saved: " & String.Join(" // ", boxes.Texts))
+            pos.ToolStripMenuItem2.PerformClick()
+            Application.DoEvents()
+            Assert.True(Rows("select * from bill2 where bill31 = '1'").Count = lines + 1, String.Join(" // ", boxes.Texts))
+        Finally
+            bas238 = kept(0) : bas575 = kept(1) : bas16 = kept(2) : bas585 = kept(3) : bas650 = kept(4) : bas137 = kept(5)
+            bas576 = kept(6) : bas581 = kept(7) : reselbox = kept(8) : bas653 = kept(9)
+        End Try
+    End Sub
+
+    ' Point of sale (Form67): Delete on a new bill, one with no saved rows, deletes nothing and reports nothing after
+    ' its question (it reported a failure of its clean-up, or a deletion that did not take place).
+    <Fact>
+    Public Sub APointOfSale67NewBillDeletedShowsOnlyTheQuestion()
+        Dim kept = {reselbox}
+        bas652 = "67"
+        reselbox = CStr(Rows("select * from drarador026").First()("taa01"))
+        Try
+            Dim pos = CType(Open("Form67", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401")), Form67)
+            Assert.True(pos IsNot Nothing, String.Join(" // ", boxes.Texts))
+            boxes.Texts.Clear()
+            Raise(pos.Label36, "OnClick")
+            Assert.True(boxes.Texts.Count = 1, String.Join(" // ", boxes.Texts))
+        Finally
+            reselbox = kept(0)
+        End Try
+    End Sub
+
+    ' Point of sale (Form67): a click on the screen's empty space keeps the item buttons its items panel (PanelEx2) shows
+    ' (the panel was emptied by the handlers that the screen's own click also runs).
+    <Fact>
+    Public Sub APointOfSale67KeepsItsItemButtonsOnAClickBesideThem()
+        Dim kept = {reselbox}
+        bas652 = "67"
+        reselbox = CStr(Rows("select * from drarador026").First()("taa01"))
+        Try
+            Dim pos = CType(Open("Form67", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0401")), Form67)
+            Assert.True(pos IsNot Nothing, String.Join(" // ", boxes.Texts))
+            pos.PanelEx2.Controls.Add(New Button With {.Text = "g1 قلم"})
+            Raise(pos, "OnClick")
+            Assert.Equal(1, pos.PanelEx2.Controls.Count)
+        Finally
+            reselbox = kept(0)
+        End Try
+    End Sub
+
+    ' Point of sale, the restaurant's (Form37): the same click beside its item buttons keeps them.
+    <Fact>
+    Public Sub APointOfSale37KeepsItsItemButtonsOnAClickBesideThem()
+        Dim kept = {reselbox}
+        Try
+            Dim pos = PointOfSale()
+            pos.PanelEx2.Controls.Add(New Button With {.Text = "g1 قلم"})
+            Raise(pos, "OnClick")
+            Assert.Equal(1, pos.PanelEx2.Controls.Count)
+        Finally
+            reselbox = kept(0)
+        End Try
+    End Sub
+
     ' The point of sale (Form37, bas652 "37") opened from its menu, the first branch its default (reselbox).
     Private Function PointOfSale() As Form37
         bas652 = "37" : reselbox = CStr(Rows("select * from drarador026").First()("taa01"))
