@@ -225,51 +225,51 @@ Partial Public Class Form77
                         kk11 = data_set11.Tables(0).Rows.Count - 1
                         If kk11 >= 0 Then
                             ' Rows.Add appends this term's count of blank rows after the rows
-                            ' already in the grid. The loop below still writes from row index 0
-                            ' for every term.
+                            ' already in the grid. The loop below writes at the running row
+                            ' index nn, so each term fills its own appended rows.
                             DataGridView4.Rows.Add(kk11 + 1)
                             For rk = 0 To kk11
                                 With DataGridView4
                                     nn = nn + 1
-                                    .Rows(rk).Cells(1).Value = data_set11.Tables(0).Rows(rk).Item("mnumber")
+                                    .Rows(nn).Cells(1).Value = data_set11.Tables(0).Rows(rk).Item("mnumber")
                                     If close_lan = "1" Or close_lan = "3" Then
-                                        .Rows(rk).Cells(2).Value = data_set11.Tables(0).Rows(rk).Item("mname")
+                                        .Rows(nn).Cells(2).Value = data_set11.Tables(0).Rows(rk).Item("mname")
                                     ElseIf close_lan = "2" Then
-                                        .Rows(rk).Cells(2).Value = data_set11.Tables(0).Rows(rk).Item("trem1")
+                                        .Rows(nn).Cells(2).Value = data_set11.Tables(0).Rows(rk).Item("trem1")
                                     End If
-                                    .Rows(rk).Cells(3).Value = data_set11.Tables(0).Rows(rk).Item("color")
-                                    .Rows(rk).Cells(4).Value = data_set11.Tables(0).Rows(rk).Item("from_in")
-                                    .Rows(rk).Cells(5).Value = data_set11.Tables(0).Rows(rk).Item("trem33")
+                                    .Rows(nn).Cells(3).Value = data_set11.Tables(0).Rows(rk).Item("color")
+                                    .Rows(nn).Cells(4).Value = data_set11.Tables(0).Rows(rk).Item("from_in")
+                                    .Rows(nn).Cells(5).Value = data_set11.Tables(0).Rows(rk).Item("trem33")
 
                                     If close_lan = "1" Or close_lan = "3" Then
-                                        .Rows(rk).Cells(6).Value = data_set11.Tables(0).Rows(rk).Item("unite1")
+                                        .Rows(nn).Cells(6).Value = data_set11.Tables(0).Rows(rk).Item("unite1")
                                     ElseIf close_lan = "2" Then
-                                        .Rows(rk).Cells(6).Value = data_set11.Tables(0).Rows(rk).Item("trem25")
+                                        .Rows(nn).Cells(6).Value = data_set11.Tables(0).Rows(rk).Item("trem25")
                                     End If
-                                    .Rows(rk).Cells(7).Value = data_set11.Tables(0).Rows(rk).Item("trem10")
+                                    .Rows(nn).Cells(7).Value = data_set11.Tables(0).Rows(rk).Item("trem10")
 
                                     If close_lan = "1" Or close_lan = "3" Then
-                                        .Rows(rk).Cells(8).Value = data_set11.Tables(0).Rows(rk).Item("unite2")
+                                        .Rows(nn).Cells(8).Value = data_set11.Tables(0).Rows(rk).Item("unite2")
                                     ElseIf close_lan = "2" Then
-                                        .Rows(rk).Cells(8).Value = data_set11.Tables(0).Rows(rk).Item("trem28")
+                                        .Rows(nn).Cells(8).Value = data_set11.Tables(0).Rows(rk).Item("trem28")
                                     End If
-                                    .Rows(rk).Cells(9).Value = data_set11.Tables(0).Rows(rk).Item("trem11")
+                                    .Rows(nn).Cells(9).Value = data_set11.Tables(0).Rows(rk).Item("trem11")
 
                                     If close_lan = "1" Or close_lan = "3" Then
-                                        .Rows(rk).Cells(10).Value = data_set11.Tables(0).Rows(rk).Item("unite3")
+                                        .Rows(nn).Cells(10).Value = data_set11.Tables(0).Rows(rk).Item("unite3")
                                     ElseIf close_lan = "2" Then
-                                        .Rows(rk).Cells(10).Value = data_set11.Tables(0).Rows(rk).Item("trem29")
+                                        .Rows(nn).Cells(10).Value = data_set11.Tables(0).Rows(rk).Item("trem29")
                                     End If
-                                    .Rows(rk).Cells(11).Value = data_set11.Tables(0).Rows(rk).Item("trem34")
-                                    .Rows(rk).Cells(12).Value = data_set11.Tables(0).Rows(rk).Item("pro1")
-                                    .Rows(rk).Cells(13).Value = data_set11.Tables(0).Rows(rk).Item("pro2")
-                                    .Rows(rk).Cells(14).Value = data_set11.Tables(0).Rows(rk).Item("pro3")
-                                    .Rows(rk).Cells(15).Value = data_set11.Tables(0).Rows(rk).Item("pro4")
-                                    .Rows(rk).Cells(16).Value = data_set11.Tables(0).Rows(rk).Item("pro5")
-                                    .Rows(rk).Cells(17).Value = data_set11.Tables(0).Rows(rk).Item("pro6")
-                                    .Rows(rk).Cells(18).Value = data_set11.Tables(0).Rows(rk).Item("trem35")
-                                    .Rows(rk).Cells(19).Value = data_set11.Tables(0).Rows(rk).Item("trem36")
-                                    .Rows(rk).Cells(20).Value = data_set11.Tables(0).Rows(rk).Item("trem37")
+                                    .Rows(nn).Cells(11).Value = data_set11.Tables(0).Rows(rk).Item("trem34")
+                                    .Rows(nn).Cells(12).Value = data_set11.Tables(0).Rows(rk).Item("pro1")
+                                    .Rows(nn).Cells(13).Value = data_set11.Tables(0).Rows(rk).Item("pro2")
+                                    .Rows(nn).Cells(14).Value = data_set11.Tables(0).Rows(rk).Item("pro3")
+                                    .Rows(nn).Cells(15).Value = data_set11.Tables(0).Rows(rk).Item("pro4")
+                                    .Rows(nn).Cells(16).Value = data_set11.Tables(0).Rows(rk).Item("pro5")
+                                    .Rows(nn).Cells(17).Value = data_set11.Tables(0).Rows(rk).Item("pro6")
+                                    .Rows(nn).Cells(18).Value = data_set11.Tables(0).Rows(rk).Item("trem35")
+                                    .Rows(nn).Cells(19).Value = data_set11.Tables(0).Rows(rk).Item("trem36")
+                                    .Rows(nn).Cells(20).Value = data_set11.Tables(0).Rows(rk).Item("trem37")
                                 End With
                             Next
                             data_set11.Reset()
