@@ -471,7 +471,7 @@ Partial Class Form115
             TextBox3.Text = ""
             ComboBox19.Text = ""
             ToolStripLabel3.Text = user_name
-            ToolStripLabel3.Text = ""
+            ToolStripLabel9.Text = ""
             Label22.Text = 0
             Label2.Text = 0
 
