@@ -234,8 +234,7 @@ Partial Public Class Form241
             TextBox3.Text = ""
             ComboBox19.Text = ""
             ToolStripLabel3.Text = user_name
-            ' Only this value remains, so the label ends up empty.
-            ToolStripLabel3.Text = ""
+            ToolStripLabel9.Text = ""
             Label22.Text = 0
             Label2.Text = 0
             Label47.Text = 0
