@@ -712,4 +712,63 @@ Public Class StockFaultsTests
                         Assert.True(r.DataGridView1.Rows.Count >= 50, r.DataGridView1.Rows.Count & " / " & String.Join(" | ", boxes.Texts))
                     End Sub)
     End Sub
+
+    ' Industry > manufacturing invoice (Form74): deleting an invoice whose made item was renamed since it was saved
+    ' stops at "check the item's name" and keeps the raw material's out row (it was deleted before the made row's
+    ' name was found unknown, and the invoice stayed without it).
+    <Fact>
+    Public Sub AManufacturingInvoiceWithARenamedItemKeepsItsRowsOnDelete()
+        Dim f = Company()
+        Dim store = CStr(Rows("select * from stores1 order by serial").First()("sname"))
+        Dim acc = {Account(f, "3696", "مواد أولية g6"), Account(f, "3697", "مواد مصنعة g6")}
+        Dim raw = Item(f, "g6R1", "خشب g6", acc(0))
+        Item(f, "g6F1", "كرسي g6", acc(0))
+        Dim number As String = Nothing, saved = 0
+        WithScreens(Sub(boxes)
+                        Dim m = CType(Opened("Form74", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0410")), Form74)
+                        m.TextBox1.Text = acc(0) : m.TextBox2.Text = acc(1)
+                        m.ComboBox1.Text = store : m.ComboBox2.Text = store
+                        Edit(m.DataGridView1, "Column6", "g6R1") : Edit(m.DataGridView1, "Column2", "2") : Edit(m.DataGridView1, "Column4", "3")
+                        Edit(m.DataGridView4, "Column40", "g6F1") : Edit(m.DataGridView4, "Column42", "1") : Edit(m.DataGridView4, "Column44", "6")
+                        m.ToolStripButton11.PerformClick()
+                        number = CStr(Rows("select * from bill9 where bill940 = 'g6R1'").Last()("bill901"))
+                        saved = Rows("select * from bill9 where bill901 = '" & number & "'").Count
+                    End Sub)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update treetable1 set mname = N'كرسي جديد g6' where mnumber = 'g6F1'", cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        WithScreens(Sub(boxes)
+                        Dim m = CType(Opened("Form74", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0410")), Form74)
+                        m.ToolStripTextBox1.Text = CStr(Val(number))
+                        Raise(m.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                        boxes.Texts.Clear()
+                        m.ToolStripButton3.PerformClick()
+                        Application.DoEvents()
+                        Assert.DoesNotContain("لقد تم حذف الفاتورة بنجاح ", boxes.Texts)
+                    End Sub)
+        Assert.Equal(saved, Rows("select * from bill9 where bill901 = '" & number & "'").Count)
+        Assert.Equal(2.0, Val(CStr(Moves(raw).Single(Function(r) CStr(r("bkind")) = "تصنيع إخراج")("a_out"))))
+    End Sub
+
+    ' Industry > manufacturing invoice (Form74): a line's code typed again keeps one entry per unit of the item in
+    ' the line's unit list, in the raw grid and in the made grid (each edit appended the units once more).
+    <Fact>
+    Public Sub AManufacturingLineCodedTwiceListsItsUnitsOnce()
+        Dim f = Company()
+        Dim acc = Account(f, "3698", "مواد وحدات g6")
+        Item(f, "g6U1", "لوح g6", acc)
+        WithScreens(Sub(boxes)
+                        Dim m = CType(Opened("Form74", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0410")), Form74)
+                        Dim counts As New List(Of Integer)
+                        For Each g In {New With {.Grid = m.DataGridView1, .Code = "Column6", .Unit = "Column3"},
+                                       New With {.Grid = m.DataGridView4, .Code = "Column40", .Unit = "Column43"}}
+                            For n = 1 To 2
+                                Edit(g.Grid, g.Code, "g6U1")
+                                counts.Add(CType(g.Grid.Rows(0).Cells(g.Unit), DataGridViewComboBoxCell).Items.Count)
+                            Next
+                        Next
+                        Assert.True(counts(0) > 0 AndAlso counts(0) = counts(1) AndAlso counts(2) = counts(3), String.Join(" ", counts) & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
 End Class
