@@ -47,6 +47,7 @@ Partial Public Class Form9
             Dim Sql As String = strSelect & " " & m_FromClause & " " & m_JoinClause & " " & m_GroupBy & " " & m_OrderBy
             Dim cn As New SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Close()
             Me.data_adapter = New SqlDataAdapter(Sql, m_ConnectString)
             Me.data_set = New DataSet
             data_adapter.Fill(data_set)
@@ -179,10 +180,10 @@ Partial Public Class Form9
 
                 '''''''''''''''''''''''''''''''''''
 
-                hh = CDbl(Label18.Text) + sdeb - (CDbl(Label17.Text) + sver)
+                hh = Val(Label18.Text) + sdeb - (Val(Label17.Text) + sver)
                 ' hh = bal1 + column 0 total - (bal2 + column 1 total). For example, 100 + 50 -
-                ' (30 + 20) = 100 shows in Label11, while -100 would show 100 in Label12. CDbl
-                ' throws on empty label text.
+                ' (30 + 20) = 100 shows in Label11, while -100 would show 100 in Label12. Val
+                ' reads empty label text as 0.
                 If hh > 0 Then
                     Label11.Text = Format(hh, count)
                     Label12.Text = "00.00"
@@ -201,6 +202,7 @@ Partial Public Class Form9
                 TextBox2.DataBindings.Clear()
                 TextBox8.DataBindings.Clear()
                 ComboBox19.DataBindings.Clear()
+                ComboBox3.DataBindings.Clear()
                 DateTimePicker1.DataBindings.Clear()
                 TextBox3.DataBindings.Clear()
                 Label17.DataBindings.Clear()
@@ -235,6 +237,8 @@ Partial Public Class Form9
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5573")
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -289,6 +293,7 @@ Partial Public Class Form9
 
             Dim cn As New SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Close()
             Me.data_adapter = New SqlDataAdapter(Sql, m_ConnectString)
             Me.data_set = New DataSet
             data_adapter.Fill(data_set)
@@ -490,11 +495,11 @@ Partial Public Class Form9
     End Sub
     Private Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         Me.Cursor = Cursors.WaitCursor
-        ' Val reads a leading number and yields 0 for text without one, but CInt on the next line
-        ' throws for such text. This handler has no Try around it.
+        ' Val reads a leading number and yields 0 for text without one, and old_number takes the
+        ' same value. This handler has no Try around it.
         k = Val(TextBox1.Text)
         xxxl = 1
-        old_number = CInt(TextBox1.Text)
+        old_number = CInt(Val(TextBox1.Text))
         Label26.Enabled = True
         Label20.Enabled = False
         Label24.Enabled = True
@@ -527,6 +532,7 @@ Partial Public Class Form9
 
         Dim cn As New SqlConnection(m_ConnectString)
         cn.Open()
+        cn.Close()
         Me.data_adapter = New SqlDataAdapter(Sql, m_ConnectString)
         Me.data_set = New DataSet
         data_adapter.Fill(data_set)
@@ -632,7 +638,7 @@ Partial Public Class Form9
 
                 ' When bal1 is zero, the opening balance is bal2 negated. For example, bal1 0 and
                 ' bal2 40 give balance1 = -40.
-                If Label18.Text = 0 Then
+                If Val(Label18.Text) = 0 Then
                     balance1 = -Val(Label17.Text)
                 Else
                     balance1 = CDec(Label18.Text)
