@@ -51,6 +51,7 @@ Partial Public Class Form9
 
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2908")
+                Exit Sub
             End Try
 
 
@@ -155,6 +156,10 @@ Partial Public Class Form9
 
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1716")
                 End Try
+                If ListBox9.Items.Count < 2 * (i + 1) Then
+                    ListBox9.Items.Add(0)
+                    ListBox9.Items.Add(0)
+                End If
             Next
 
 
@@ -196,9 +201,9 @@ Partial Public Class Form9
                     x1 = ListBox9.Items(2 * i)
 
                     ProgressBar1.Value = 75
-                    ' A zero limit ends the limit loop at this row.
+                    ' A zero limit skips the check for this row.
                     If x1 = 0 Then
-                        Exit For
+                        Continue For
                     Else
 
                         ' Caption of the option that lets the user ignore the limit and add the
@@ -275,6 +280,8 @@ Partial Public Class Form9
                     End If
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1969")
+                    ProgressBar1.Visible = False
+                    Exit Sub
                 End Try
             Next
 
@@ -284,6 +291,19 @@ Partial Public Class Form9
 
                 ' The budget check uses gdep as the limit, with gkin choosing a signed (1) or
                 ' absolute (2) comparison as in the limit loop. The panel names the cash account.
+                q = Modify_table(TextBox3.Text.Trim)
+                q = Modify_table(q)
+                q = Modify_table(q)
+                Dim data_adapter_cash = New SqlDataAdapter("select * from " & QuoteName(q), CSUD)
+                Dim dataset_cash = New DataSet
+                data_adapter_cash.Fill(dataset_cash)
+                credit = 0
+                debt = 0
+                For Each data_row_cash As DataRow In dataset_cash.Tables(0).Rows
+                    credit = credit + data_row_cash.Item("credit")
+                    debt = debt + data_row_cash.Item("debt")
+                Next
+                balance = debt - credit
                 For i = 0 To lin
 
                     If gkin = 1 Then
