@@ -169,6 +169,8 @@ Partial Public Class Form9
                 Call mklfa()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2913")
+                ProgressBar1.Visible = False
+                Exit Sub
             End Try
             date1 = Format(DateTimePicker1.Value, "yyyy/MM/dd")
             kin = 2
@@ -231,6 +233,10 @@ Partial Public Class Form9
 
                     End Try
                 End If
+                If ListBox9.Items.Count < 2 * (i + 1) Then
+                    ListBox9.Items.Add(0)
+                    ListBox9.Items.Add(0)
+                End If
 4545:
             Next
             Dim debt1 As Decimal = 0
@@ -241,6 +247,9 @@ Partial Public Class Form9
             Dim re11 As Decimal
             For i = 0 To lin
                 ccoo1 = DataGrid1.Item(i, 2).ToString.Trim
+                If ccoo1 = "" Then Continue For
+                debt1 = 0
+                credit1 = 0
                 ccoo1 = Modify_table(DataGrid1.Item(i, 2).ToString.Trim)
                 ccoo1 = Modify_table(ccoo1)
                 ccoo1 = Modify_table(ccoo1)
@@ -338,9 +347,24 @@ Partial Public Class Form9
 
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2765")
+                    ProgressBar1.Visible = False
+                    Exit Sub
                 End Try
             Next
             If gdep <> 0 Then
+                ccoo1 = Modify_table(TextBox3.Text.Trim)
+                ccoo1 = Modify_table(ccoo1)
+                ccoo1 = Modify_table(ccoo1)
+                Dim da_cash As New SqlDataAdapter("select * from " + ccoo1, CSUD)
+                Dim ds_cash As New DataSet
+                da_cash.Fill(ds_cash)
+                debt1 = 0
+                credit1 = 0
+                For Each data_row_cash As DataRow In ds_cash.Tables(0).Rows
+                    credit1 = credit1 + Val(data_row_cash.Item("credit"))
+                    debt1 = debt1 + Val(data_row_cash.Item("debt"))
+                Next
+                balance = debt1 - credit1
                 For i = 0 To lin
                     If gkin = 1 Then
                         If DataGrid1.Item(i, 0) = 0 Then
