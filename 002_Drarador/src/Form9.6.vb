@@ -55,6 +55,7 @@ Partial Public Class Form9
 
             Dim cn As New SqlConnection(m_ConnectString)
             cn.Open()
+            cn.Close()
 
             data_adapter = New SqlDataAdapter(select_string, m_ConnectString)
             data_set = New DataSet
@@ -172,9 +173,8 @@ Partial Public Class Form9
             End If
             ' Bound balances plus this voucher's totals, debit side minus credit side. For
             ' example, bal1 100 and d 50 against bal2 30 and c 200 gives 150 - 230 = -80, so
-            ' Label12 shows 80 and Label11 shows zero. Label text that is not numeric throws here
-            ' and lands in the Catch.
-            hh = Label18.Text + d - (Label17.Text + c)
+            ' Label12 shows 80 and Label11 shows zero. Val reads empty label text as 0.
+            hh = Val(Label18.Text) + d - (Val(Label17.Text) + c)
             If hh > 0 Then
                 Label11.Text = Format(hh, count)
                 Label12.Text = "00.00"
@@ -207,6 +207,8 @@ Partial Public Class Form9
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5572")
+        Finally
+            Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -250,6 +252,7 @@ Partial Public Class Form9
 
         Dim cn As New SqlConnection(m_ConnectString)
         cn.Open()
+        cn.Close()
 
         data_adapter = New SqlDataAdapter(select_string, m_ConnectString)
         data_set = New DataSet
@@ -353,7 +356,7 @@ Partial Public Class Form9
             Label10.Text = "00.00"
         End If
         ' Same balance as in Label15_Click: bal1 plus d minus bal2 plus c.
-        hh = Label18.Text + d - (Label17.Text + c)
+        hh = Val(Label18.Text) + d - (Val(Label17.Text) + c)
         If hh > 0 Then
             Label11.Text = Format(hh, count)
             Label12.Text = "00.00"
@@ -397,6 +400,7 @@ Partial Public Class Form9
 
         Dim cn As New SqlConnection(m_ConnectString)
         cn.Open()
+        cn.Close()
 
 
         data_adapter = New SqlDataAdapter(select_string, m_ConnectString)
