@@ -159,6 +159,185 @@ Public Class VoucherEditTests
                     End Sub)
     End Sub
 
+    ' Vouchers > cash journal voucher (Form9): a line of 100 on an account with no limit before a line of 100 on an
+    ' account limited to 50 stops the save at the limit's notice (GroupBox10); the first line's zero limit ended the
+    ' check, and the voucher was saved over the second account's limit.
+    <Fact>
+    Public Sub ACashJournalVoucherOverALaterLinesLimitIsNotSaved()
+        Dim f = Company()
+        Dim a = G2Account(f, "7201"), c = G2Account(f, "7203")
+        Exec("update treetable set depo = '50', credeb = '2' where acom = N'" & c & "'")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form9", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0305")), Form9)
+                            G2Lines(v, {a, c}, {"100", "100"}, "g2L1")
+                            Click(v.Label20)
+                            Click(v.Label51)
+                            Assert.True(v.GroupBox10.Visible AndAlso Rows("select * from bond4 where declaration = 'g2L1'").Count = 0,
+                                        String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            Exec("update treetable set depo = '0' where acom = N'" & c & "'")
+        End Try
+    End Sub
+
+    ' Vouchers > cash journal voucher (Form9): a saved voucher of 300 on one account and 100 on a second one, the
+    ' second limited to 250 (absolute), opened by its number and stored again with Edit and its Yes, is stored with
+    ' no limit notice; the first account's movements were added to the second one's balance (400 + 100 over 250).
+    <Fact>
+    Public Sub ACashJournalVoucherStoredAgainChecksEachAccountsOwnBalance()
+        Dim f = Company()
+        Dim a = G2Account(f, "7201"), b = G2Account(f, "7202")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form9", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0305")), Form9)
+                            G2Lines(v, {a, b}, {"300", "100"}, "g2E1")
+                            Click(v.Label20)
+                            Click(v.Label51)
+                            Dim saved = Rows("select * from bond4 where declaration = 'g2E1'")
+                            Assert.True(saved.Count = 2, String.Join(" | ", boxes.Texts))
+                            Exec("update treetable set depo = '250', credeb = '2' where acom = N'" & b & "'")
+                            Dim shown = boxes.Texts.Count
+                            v.TextBox1.Text = CStr(Val(saved(0)("bnumber")))
+                            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                Invoke(v.TextBox1, {EventArgs.Empty})
+                            Application.DoEvents()
+                            Click(v.Label25)
+                            Click(v.Label55)
+                            Assert.True(Not v.GroupBox10.Visible AndAlso boxes.Texts.Count = shown AndAlso
+                                        Rows("select * from bond4 where declaration = 'g2E1'").Count = 2,
+                                        String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            Exec("update treetable set depo = '0' where acom = N'" & b & "'")
+        End Try
+    End Sub
+
+    ' Vouchers > cash journal voucher (Form9): the number box emptied and left shows no error (CInt of the empty
+    ' text threw, with no handler around it).
+    <Fact>
+    Public Sub ACashJournalVoucherNumberBoxLeftEmptyGivesNoError()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form9", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0305")), Form9)
+                        v.TextBox1.Text = ""
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Assert.Equal(Cursors.Default, v.Cursor)
+                    End Sub)
+    End Sub
+
+    ' Vouchers > cash journal voucher (Form9): First (Label15), Next (Label14) and then Last (Label16) show the last
+    ' voucher with no error (Next left the second combo box bound, and Last bound it again).
+    <Fact>
+    Public Sub ACashJournalVoucherNextThenLastShowsTheLastVoucher()
+        Dim f = Company()
+        Dim a = G2Account(f, "7201"), b = G2Account(f, "7202")
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form9", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0305")), Form9)
+                        For Each note In {"g2N1", "g2N2", "g2N3"}
+                            G2Lines(v, {a, b}, {"10", "10"}, note)
+                            Click(v.Label20)
+                            Click(v.Label51)
+                        Next
+                        Dim shown = boxes.Texts.Count
+                        v.TextBox1.Text = CStr(Val(Rows("select * from bond4 where declaration = 'g2N1'")(0)("bnumber")))
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Click(v.Label15)
+                        Click(v.Label14)
+                        Assert.True(v.Label16.Enabled, v.TextBox1.Text)
+                        Click(v.Label16)
+                        Assert.True(v.TextBox1.Text = CStr(Val(Rows("select * from bond4 order by bnumber").Last()("bnumber"))) AndAlso
+                                    boxes.Texts.Count = shown, v.TextBox1.Text & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Vouchers > cash journal voucher (Form9): with a cash account (picked in its box) whose budget is 50 (absolute) and
+    ' has no movements, lines of 10 after another voucher put 500 on the last line's account are saved with no limit
+    ' notice; the budget was checked against that account's balance (500) instead of the cash account's (0).
+    <Fact>
+    Public Sub ACashJournalVoucherChecksTheBudgetOnTheCashAccountsBalance()
+        Dim f = Company()
+        Dim a = G2Account(f, "7201"), e = G2Account(f, "7205"), cash = G2Account(f, "7204")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form9", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0305")), Form9)
+                            G2Lines(v, {e}, {"500"}, "g2B0")
+                            Click(v.Label20)
+                            Click(v.Label51)
+                            Exec("update treetable set depo = '50', credeb = '2' where acom = N'" & cash & "'")
+                            v.TextBox3.Text = cash
+                            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                Invoke(v.TextBox3, {EventArgs.Empty})
+                            Application.DoEvents()
+                            Dim shown = boxes.Texts.Count
+                            G2Lines(v, {a, e}, {"10", "10"}, "g2B1")
+                            Click(v.Label20)
+                            Click(v.Label51)
+                            Assert.True(Not v.GroupBox10.Visible AndAlso boxes.Texts.Count = shown AndAlso
+                                        Rows("select * from bond4 where declaration = 'g2B1'").Count = 2,
+                                        v.Label68.Text & " / " & String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            Exec("update treetable set depo = '0' where acom = N'" & cash & "'")
+        End Try
+    End Sub
+
+    ' Vouchers > cash journal voucher (Form9): a line of 100 with a cash account (picked in its box) that has no
+    ' movements and a budget of 50 (absolute) stops the save at the limit's notice; the budget of such an account was
+    ' not read, and the voucher was saved over it.
+    <Fact>
+    Public Sub ACashJournalVoucherOverANewCashAccountsBudgetIsNotSaved()
+        Dim f = Company()
+        Dim a = G2Account(f, "7201"), cash = G2Account(f, "7206")
+        Exec("update treetable set depo = '50', credeb = '2' where acom = N'" & cash & "'")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form9", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0305")), Form9)
+                            v.TextBox3.Text = cash
+                            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                Invoke(v.TextBox3, {EventArgs.Empty})
+                            Application.DoEvents()
+                            G2Lines(v, {a}, {"100"}, "g2C1")
+                            Click(v.Label20)
+                            Click(v.Label51)
+                            Assert.True(v.GroupBox10.Visible AndAlso Rows("select * from bond4 where declaration = 'g2C1'").Count = 0,
+                                        String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            Exec("update treetable set depo = '0' where acom = N'" & cash & "'")
+        End Try
+    End Sub
+
+    ''' <summary>The account g2J n made in the accounts tree (Form113) when missing; its full name.</summary>
+    Private Function G2Account(f As Form1, n As String) As String
+        If Rows("select * from treetable where anumber = '" & n & "'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                            t.ToolStripButton1.PerformClick()
+                            t.TextBox1.Text = n : t.TextBox2.Text = "g2J " & n : t.ComboBox1.Text = "ميزانية"
+                            t.ToolStripButton2.PerformClick()
+                        End Sub)
+        End If
+        Return CStr(Rows("select * from treetable where anumber = '" & n & "'").Single()("acom"))
+    End Function
+
+    ''' <summary>Types one received line (column 0) per account in Form9's grid, with the amount and the note.</summary>
+    Private Shared Sub G2Lines(v As Form9, accounts As String(), amounts As String(), note As String)
+        v.DataGrid1.Focus()
+        Application.DoEvents()
+        For row = 0 To accounts.Length - 1
+            Edit(v.DataGrid1, row, 0, amounts(row))
+            Edit(v.DataGrid1, row, 2, accounts(row))
+            Edit(v.DataGrid1, row, 3, note)
+        Next
+        v.DataGrid1.CurrentCell = New DataGridCell(accounts.Length - 1, 0)
+        Application.DoEvents()
+    End Sub
+
     ' The company as FormEventsBTests makes it (financial year, a store), the accounts 2437 and 2438 added in the
     ' accounts tree (Form113), and a box chosen in the voucher options (Form109) for the vouchers that have none.
     Private Function Company() As Form1
