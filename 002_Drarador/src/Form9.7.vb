@@ -278,6 +278,9 @@ Partial Public Class Form9
                 End If
                 For i = 0 To y
                     data_row = dtsauto.Tables("treetable").Rows(i)
+                    If acm = data_row("acom") Then
+                        GoTo 10
+                    End If
                     ListBox1.Items.Add(data_row("acom"))
                 Next
 
@@ -461,12 +464,15 @@ Partial Public Class Form9
         End Try
     End Sub
 
+    Private ReadOnly menuHoverFont As New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+    Private ReadOnly menuPlainFont As New Font("Traditional Arabic", 14, FontStyle.Bold)
+
     Private Sub Label20_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label20.MouseMove
-        Label20.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label20.Font = menuHoverFont
     End Sub
 
     Private Sub Label24_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label24.MouseMove
-        Label24.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label24.Font = menuHoverFont
     End Sub
 
     ''' <summary>
@@ -474,28 +480,28 @@ Partial Public Class Form9
     ''' by their own MouseMove handlers.
     ''' </summary>
     Private Sub Label21_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label21.MouseMove
-        Label20.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label24.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label25.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label26.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label27.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
-        Label48.Font = New Font("Traditional Arabic", 14, FontStyle.Bold)
+        Label20.Font = menuPlainFont
+        Label24.Font = menuPlainFont
+        Label25.Font = menuPlainFont
+        Label26.Font = menuPlainFont
+        Label27.Font = menuPlainFont
+        Label48.Font = menuPlainFont
     End Sub
 
     Private Sub Label25_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label25.MouseMove
-        Label25.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label25.Font = menuHoverFont
     End Sub
 
     Private Sub Label48_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label48.MouseMove
-        Label48.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label48.Font = menuHoverFont
     End Sub
 
     Private Sub Label26_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label26.MouseMove
-        Label26.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label26.Font = menuHoverFont
     End Sub
 
     Private Sub Label27_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label27.MouseMove
-        Label27.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label27.Font = menuHoverFont
     End Sub
 
     Private Sub Label27_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label27.Click
@@ -618,12 +624,6 @@ Partial Public Class Form9
             data_set1 = New DataSet
             data_adapter1.Fill(data_set1)
             kk1 = data_set1.Tables(0).Rows.Count - 1
-            If kk1 < 0 Then
-                Label17.Text = "00.00"
-                Label18.Text = "00.00"
-                TextBox2.Focus()
-                Exit Sub
-            End If
             bd = 0
             bc = 0
             For i = 0 To kk1
