@@ -163,31 +163,31 @@ Partial Public Class Form8
                 TextBox1.Text = Val(data_row6.Item("bnumber"))
                 ' old_number holds the number after Val, so "007" is stored as 7.
                 old_number = TextBox1.Text
-                now_orderz = data_row6.Item("orderz")
-                TextBox3.Text = data_row6.Item("gacount")
+                now_orderz = col_text(data_row6.Item("orderz"))
+                TextBox3.Text = col_text(data_row6.Item("gacount"))
                 ' old_name keeps the gacount value as it was loaded.
                 old_name = TextBox3.Text
 
                 TextBox9.Text = data_row6.Item("bon12")
 
-                ComboBox19.Text = data_row6.Item("bon1")
+                ComboBox19.Text = col_text(data_row6.Item("bon1"))
 
-                TextBox2.Text = data_row6.Item("bnote")
-                DomainUpDown1.Text = data_row6.Item("brank")
-                Label78.Text = data_row6.Item("bname")
+                TextBox2.Text = col_text(data_row6.Item("bnote"))
+                DomainUpDown1.Text = col_text(data_row6.Item("brank"))
+                Label78.Text = col_text(data_row6.Item("bname"))
 
-                Label68.Text = data_row6.Item("bon20")
-                ComboBox2.Text = data_row6.Item("bon11")
-                ComboBox3.Text = data_row6.Item("bon13")
-                DateTimePicker1.Text = data_row6.Item("dedate")
+                Label68.Text = col_text(data_row6.Item("bon20"))
+                ComboBox2.Text = col_text(data_row6.Item("bon11"))
+                ComboBox3.Text = col_text(data_row6.Item("bon13"))
+                DateTimePicker1.Text = col_text(data_row6.Item("dedate"))
 
-                ComboBox11.Text = data_row6.Item("bon4")
-                TextBox8.Text = data_row6.Item("bon5")
-                TextBox7.Text = data_row6.Item("bon8")
-                DateTimePicker3.Text = data_row6.Item("bon9")
-                ComboBox4.Text = data_row6.Item("bon10")
-                Label18.Text = data_row6.Item("bal1")
-                Label17.Text = data_row6.Item("bal2")
+                ComboBox11.Text = col_text(data_row6.Item("bon4"))
+                TextBox8.Text = col_text(data_row6.Item("bon5"))
+                TextBox7.Text = col_text(data_row6.Item("bon8"))
+                DateTimePicker3.Text = col_text(data_row6.Item("bon9"))
+                ComboBox4.Text = col_text(data_row6.Item("bon10"))
+                Label18.Text = col_text(data_row6.Item("bal1"))
+                Label17.Text = col_text(data_row6.Item("bal2"))
 
                 ' For modes 1 and 3, the credits count toward the balance. A positive bal1 is the
                 ' base, otherwise bal2 is taken as negative. With bal1 0, bal2 200 and credits 50,
