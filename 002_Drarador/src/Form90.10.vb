@@ -500,7 +500,7 @@ Partial Public Class Form90
                 Label64.Visible = True
                 Label8.Visible = True
             ElseIf get_exbal = 3 Then
-                Label7.Visible = False
+                Label17.Visible = False
                 Label18.Visible = False
                 Label10.Visible = False
                 Label63.Visible = False
