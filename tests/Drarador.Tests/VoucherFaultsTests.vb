@@ -393,6 +393,142 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Vouchers > receipt voucher (Form8): a saved receipt whose note is null in the database opens whole after
+    ' another receipt: no message, and its own line is shown, not the other receipt's.
+    <Fact>
+    Public Sub AReceiptWithANullNoteOpensWhole()
+        Dim f = Company()
+        Dim a = Account("3501")
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form8", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0303")), Form8)
+                        For Each line In {"g5 null note", "g5 other note"}
+                            Click(v.Label26)
+                            v.DataGrid1.Focus()
+                            Application.DoEvents()
+                            Edit(v.DataGrid1, 0, 0, If(line = "g5 null note", "71", "41"))
+                            Edit(v.DataGrid1, 0, 1, a)
+                            Edit(v.DataGrid1, 0, 2, line)
+                            v.DataGrid1.CurrentCell = New DataGridCell(0, 0)
+                            Application.DoEvents()
+                            Click(v.Label21)
+                            Click(v.Label51)
+                        Next
+                        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update bond2 set bnote = NULL where declaration = 'g5 null note'", cn)
+                            cn.Open()
+                            cmd.ExecuteNonQuery()
+                        End Using
+                        v.TextBox1.Text = CStr(Val(Rows("select * from bond2 where declaration = 'g5 other note'").Single()("bnumber")))
+                        Raise(v.TextBox1, "OnLeave")
+                        Dim shown = boxes.Texts.Count
+                        v.TextBox1.Text = CStr(Val(Rows("select * from bond2 where declaration = 'g5 null note'").Single()("bnumber")))
+                        Raise(v.TextBox1, "OnLeave")
+                        Dim lines = String.Join(",", CType(v.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("declaration").ToString()))
+                        Assert.True(boxes.Texts.Count = shown AndAlso lines = "g5 null note", lines & ": " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Vouchers > receipt voucher (Form8) with the balances hidden (voucher option 3): both balance figures are hidden.
+    <Fact>
+    Public Sub AReceiptHidesBothBalancesInOptionThree()
+        Dim f = Company()
+        Dim was = get_exbal
+        get_exbal = 3
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form8", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0303")), Form8)
+                            Assert.False(v.Label17.Visible Or v.Label18.Visible)
+                        End Sub)
+        Finally
+            get_exbal = was
+        End Try
+    End Sub
+
+    ' Instalments > instalment receipt (Form90) with the balances hidden (voucher option 3): both balance figures are
+    ' hidden.
+    <Fact>
+    Public Sub AnInstalmentReceiptHidesBothBalancesInOptionThree()
+        Dim f = Company()
+        Dim was = get_exbal
+        get_exbal = 3
+        Try
+            WithScreens(Sub(boxes)
+                            Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
+                            Assert.False(v.Label17.Visible Or v.Label18.Visible)
+                        End Sub)
+        Finally
+            get_exbal = was
+        End Try
+    End Sub
+
+    ' Modules > instalments > card (Form87), interest on the rest after the down payment: price 1000, down payment
+    ' 200, term 12 and the rate 10 typed one key at a time give 1000 + 800 * 10% = 1080, as typing it at once does.
+    <Fact>
+    Public Sub TheCardsInterestOnTheRestDoesNotGrowWithEachKey()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form87", Sub() ProgramFixture.ClickMenu(f, "ButtonItem23")), Form87)
+                        c.TextBox91.Text = "1000"
+                        c.TextBox99.Text = "200"
+                        c.RadioButton42.Checked = True
+                        c.TextBox3.Text = "12"
+                        c.TextBox4.Text = "1"
+                        c.TextBox4.Text = "10"
+                        Assert.Equal("1080", c.Label140.Text)
+                    End Sub)
+    End Sub
+
+    ' Modules > instalments > card (Form87): a card saved with interest on the rest opens with that option after a
+    ' card saved with interest on the full price.
+    <Fact>
+    Public Sub ACardOpensWithItsInterestBase()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form87", Sub() ProgramFixture.ClickMenu(f, "ButtonItem23")), Form87)
+                        For Each name In {"g5 card full", "g5 card rest"}
+                            c.ToolStripButton1.PerformClick()
+                            c.ComboBox4.Text = "g5C"
+                            c.TextBox1.Text = name
+                            c.TextBox91.Text = "500"
+                            If name = "g5 card rest" Then c.RadioButton42.Checked = True Else c.RadioButton41.Checked = True
+                            c.ToolStripButton2.PerformClick()
+                        Next
+                        c.ComboBox1.SelectedItem = "g5C"
+                        Application.DoEvents()
+                        For Each name In {"g5 card full", "g5 card rest"}
+                            c.ListView1.SelectedItems.Clear()
+                            c.ListView1.Items.Cast(Of ListViewItem)().Single(Function(x) x.SubItems(1).Text = name).Selected = True
+                            Application.DoEvents()
+                        Next
+                        Assert.True(c.TextBox1.Text = "g5 card rest" AndAlso c.RadioButton42.Checked AndAlso Not c.RadioButton41.Checked,
+                                    c.TextBox1.Text & ": " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Modules > instalments > card (Form87): a card saved with a first photo, opened and saved again with a picture
+    ' file that was removed after it was picked, keeps its first photo.
+    <Fact>
+    Public Sub ACardKeepsItsPhotoWhenThePickedFileIsGone()
+        Dim f = program.MainForm()
+        Dim pic = IO.Path.Combine(IO.Path.GetTempPath(), "g5 card photo.png")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dp1.png"), pic, True)
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form87", Sub() ProgramFixture.ClickMenu(f, "ButtonItem23")), Form87)
+                        Dim picked = GetType(Form87).GetField("picok", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        c.ToolStripButton1.PerformClick()
+                        c.ComboBox4.Text = "g5P"
+                        c.TextBox1.Text = "g5 card photo"
+                        picked.SetValue(c, pic)
+                        c.ToolStripButton2.PerformClick()
+                        c.ComboBox1.SelectedItem = "g5P"
+                        c.ListView1.Items(0).Selected = True
+                        Application.DoEvents()
+                        picked.SetValue(c, pic)
+                        IO.File.Delete(pic)
+                        c.ToolStripButton2.PerformClick()
+                        Assert.True(Rows("select * from pc1 where txt = '" & c.Label8.Text & "' and txtx = '1'").Count = 1, String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Directories > cost centres (Form13), main centres B13 Sales and B13 Admin: with B13 Sales chosen, two sub-centres
     ' added one after the other through "new sub-centre" are both saved under B13 Sales.
     <Fact>
