@@ -696,11 +696,6 @@ Partial Public Class Form87
     End Sub
 
     Private Sub SetSlotImage(ByVal pb As System.Windows.Forms.PictureBox, ByVal path As String)
-        Dim old As System.Drawing.Image = pb.Image
-        pb.Image = System.Drawing.Image.FromFile(path)
-        If old IsNot Nothing Then
-            If PictureBox11.Image Is old Then PictureBox11.Image = pb.Image
-            old.Dispose()
-        End If
+        SwapImage(pb, PictureBox11, System.Drawing.Image.FromFile(path))
     End Sub
 End Class

@@ -133,12 +133,7 @@ Partial Public Class Form88
     ''' (PictureBox11) takes the new image when it was showing the replaced one.
     ''' </summary>
     Private Sub SetPicture(box As PictureBox, path As String)
-        Dim old As Image = box.Image
-        box.Image = Image.FromFile(path)
-        If old IsNot Nothing Then
-            If PictureBox11.Image Is old Then PictureBox11.Image = box.Image
-            old.Dispose()
-        End If
+        SwapImage(box, PictureBox11, Image.FromFile(path))
     End Sub
 
 

@@ -32,14 +32,9 @@ Partial Public Class Form89
     End Sub
 
     Private Sub SetBoxImage(box As PictureBox, path As String)
-        Dim old As Image = box.Image
         Using src As Image = Image.FromFile(path)
-            box.Image = New Bitmap(src)
+            SwapImage(box, PictureBox11, New Bitmap(src))
         End Using
-        If old IsNot Nothing Then
-            If PictureBox11.Image Is old Then PictureBox11.Image = box.Image
-            old.Dispose()
-        End If
     End Sub
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Try

@@ -1000,6 +1000,18 @@ Module Module1
         End If
     End Function
     ''' <summary>
+    ''' Puts img in box and disposes the image it replaces. The preview box takes img when it was
+    ''' showing the replaced image.
+    ''' </summary>
+    Public Sub SwapImage(box As PictureBox, preview As PictureBox, img As Image)
+        Dim old As Image = box.Image
+        box.Image = img
+        If old IsNot Nothing Then
+            If preview.Image Is old Then preview.Image = img
+            old.Dispose()
+        End If
+    End Sub
+    ''' <summary>
     ''' Left-pads a trimmed number with zeros to eight characters, so "42" becomes "00000042". Text
     ''' of eight or more characters comes back unchanged.
     ''' </summary>
