@@ -48,10 +48,6 @@ Partial Public Class Form89
     Dim picok As String
     Dim dtt2 As String
     ''' <summary>
-    ''' True when the last delet_record1 call ran its delete without an exception.
-    ''' </summary>
-    Dim delet_ok As Boolean
-    ''' <summary>
     ''' Writes the nine picture slots for the record named in ToolStripTextBox1, keyed by txt and
     ''' the slot number in txtx. All slots share one Try, so an exception in any slot shows the
     ''' message and skips the slots after it, while slots already done stay written. Nothing runs in
@@ -107,7 +103,7 @@ Partial Public Class Form89
                 ' photok is an Integer passed to a String parameter, so it travels as text, e.g. 1
                 ' becomes "1".
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 ' The size is set to the array length so the whole image is sent as VarBinary.
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
@@ -149,7 +145,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -187,7 +183,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -226,7 +222,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -265,7 +261,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -304,7 +300,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -342,7 +338,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -380,7 +376,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -418,7 +414,7 @@ Partial Public Class Form89
                 fsImage.Read(arrImage, 0, arrImage.Length)
                 fsImage.Close()
                 delet_record1("phta", "txt", ToolStripTextBox1.Text, "txtx", photok)
-                If Not delet_ok Then Exit Sub
+                If delet_failed Then Exit Sub
 
                 Dim myParm As New SqlParameter("@photo", SqlDbType.VarBinary, arrImage.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, arrImage)
                 mySqlCommand6.Parameters.Add(myParm)
@@ -449,15 +445,15 @@ Partial Public Class Form89
         ' Nothing is turned into an empty string so the parameter is always sent with a value.
         ocd.Parameters.AddWithValue("@t2", If(t2, ""))
         ocd.Parameters.AddWithValue("@t4", If(t4, ""))
+        delet_failed = False
         Try
             'open connection 
-            delet_ok = False
             oCmd.Connection.Open()
             ocd.ExecuteNonQuery()
-            delet_ok = True
         Catch ex As Exception
-            ' The error is shown and not rethrown; delet_ok stays False, so pr_photo stops
+            ' The error is shown and not rethrown; delet_failed is set, so pr_photo stops
             ' before its insert.
+            delet_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2414")
         Finally
             ' Closing in Finally releases oCmd.Connection even when the delete fails.

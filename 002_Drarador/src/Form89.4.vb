@@ -50,7 +50,6 @@ Partial Public Class Form89
                 ' Old installment rows are removed first so the rewritten schedule replaces the
                 ' previous one instead of adding to it. They are matched on taa07 against t1 as
                 ' passed, while the new rows store the unpadded number nnb.
-                delet_failed = False
                 delet_record4("drarador003", "taa07", t1)
                 If delet_failed Then Exit Sub
                 insert_record003("drarador003", "", mtg, TextBox20.Text.Trim, 0, TextBox4.Text.Trim, TextBox12.Text.Trim, nnb, 0, 0, "الدفعة الأولى", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")

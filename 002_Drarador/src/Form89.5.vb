@@ -480,7 +480,6 @@ Partial Public Class Form89
             Else
                 snnb = nnb
             End If
-            delet_failed = False
             Call delet_record4("drarador004", "taa01", snnb)
             If delet_failed Then Exit Sub
             Call delet_record4("drarador003", "taa07", bba)
@@ -491,6 +490,9 @@ Partial Public Class Form89
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2330")
         End Try
     End Sub
+    ''' <summary>
+    ''' True when the last delet_record1 or delet_record4 call failed.
+    ''' </summary>
     Private delet_failed As Boolean
 
     Sub delet_record4(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
@@ -501,6 +503,7 @@ Partial Public Class Form89
         Dim k1 As String = "delete from " + table_name + " where " + t1 + " = @value "
         Dim Con As New SqlClient.SqlCommand(k1, oCmd.Connection)
         Con.Parameters.AddWithValue("@value", If(t2, String.Empty))
+        delet_failed = False
         Try
             oCmd.Connection.Open()
             Con.ExecuteNonQuery()
