@@ -63,6 +63,7 @@ Partial Public Class Form90
         Me.data_adapter = New SqlDataAdapter(full_command, m_ConnectString)
         Me.data_set = New DataSet()
         Me.data_adapter.Fill(Me.data_set)
+        db_connection.Close()
 
         ' Make the single-record data-bound labels.
         Me.data_table = Me.data_set.Tables(0)
@@ -92,8 +93,7 @@ Partial Public Class Form90
         End If
         ' DomainUpDown1 is bound to brank, so it shows the first returned row's rank and the
         ' user's rank is compared with that row only. VB converts the text to a number for the
-        ' comparison. When the check fails, nothing below runs, and the grid, lists and totals
-        ' keep the previous voucher's values.
+        ' comparison. When the check fails, clear_voucher empties the grid, lists and totals.
         If urank >= DomainUpDown1.Text Then
 
             DisplayResults()
@@ -226,7 +226,28 @@ Partial Public Class Form90
                 MenuItem5.Enabled = False
                 MenuItem7.Enabled = False
             End If
+        Else
+            clear_voucher()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A voucher above the user's rank: its number stays in TextBox1, the grid, lists and totals
+    ''' are emptied and the edit, delete and print controls disabled.
+    ''' </summary>
+    Private Sub clear_voucher()
+        DataGrid1.DataSource = data_set.Tables(0).Clone()
+        ListBox4.Items.Clear()
+        ListBox5.Items.Clear()
+        lin = -1
+        Label9.Text = "00.00" : Label10.Text = "00.00" : Label11.Text = "00.00" : Label12.Text = "00.00"
+        Label24.Enabled = False
+        MenuItem2.Enabled = False
+        Label25.Enabled = False
+        MenuItem4.Enabled = False
+        Label37.Enabled = False
+        MenuItem8.Enabled = False
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label13.Click
@@ -251,8 +272,8 @@ Partial Public Class Form90
         MenuItem7.Enabled = False ' add
         MenuItem8.Enabled = True ' last
         If k = h Then
-            Label11.Enabled = False
-            Label12.Enabled = False
+            Label16.Enabled = False
+            Label14.Enabled = False
         End If
         ' Turns off the backward buttons at s or at voucher 1.
         If k = s Or k = 1 Then
@@ -279,6 +300,7 @@ Partial Public Class Form90
         Me.data_adapter = New SqlDataAdapter(full_command, m_ConnectString)
         Me.data_set = New DataSet()
         Me.data_adapter.Fill(Me.data_set)
+        db_connection.Close()
 
         ' Make the single-record data-bound labels.
         Me.data_table = Me.data_set.Tables(0)
@@ -418,6 +440,8 @@ Partial Public Class Form90
                 MenuItem5.Enabled = False
                 MenuItem7.Enabled = False
             End If
+        Else
+            clear_voucher()
         End If
     End Sub
 
@@ -479,9 +503,8 @@ Partial Public Class Form90
 
         k = Val(TextBox1.Text)
         xxxl = 1
-        ' Unlike k, which uses Val, this converts the text directly, so non-numeric text throws
-        ' InvalidCastException.
-        old_number = TextBox1.Text
+        ' Like k, this reads the text with Val, so non-numeric text counts as 0.
+        old_number = Val(TextBox1.Text)
         Label26.Enabled = True ' cancel
         Label21.Enabled = False ' add
         Label25.Enabled = True ' save
@@ -523,6 +546,7 @@ Partial Public Class Form90
         Me.data_adapter = New SqlDataAdapter(full_command, m_ConnectString)
         Me.data_set = New DataSet()
         Me.data_adapter.Fill(Me.data_set)
+        db_connection.Close()
 
         ' Make the single-record data-bound labels.
         Me.data_table = Me.data_set.Tables(0)
@@ -655,6 +679,8 @@ Partial Public Class Form90
                 MenuItem5.Enabled = False
                 MenuItem7.Enabled = False
             End If
+        Else
+            clear_voucher()
         End If
     End Sub
 
