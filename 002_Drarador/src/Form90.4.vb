@@ -73,6 +73,7 @@ Partial Public Class Form90
 
             data_set = New DataSet
             data_adapter.Fill(data_set)
+            db_cn.Close()
             data_table = data_set.Tables(0)
             Label78.DataBindings.Clear()
             DomainUpDown1.DataBindings.Clear()
@@ -106,8 +107,7 @@ Partial Public Class Form90
 
             ' The voucher is shown only when the user's rank is at least the brank bound from its
             ' first row. The comparison converts that text to a number, so brank must be numeric.
-            ' Otherwise only the cursor is reset, and the grid and fields keep the previous
-            ' voucher.
+            ' Otherwise clear_voucher empties the grid, lists and totals.
             If urank >= DomainUpDown1.Text Then
                 DisplayResults()
                 DataGrid1.DataSource = data_set.Tables(0)
@@ -241,7 +241,7 @@ Partial Public Class Form90
                     MenuItem7.Enabled = False
                 End If
             Else
-                Me.Cursor = Cursors.Default
+                clear_voucher()
             End If
         End If
     End Sub
@@ -303,6 +303,7 @@ Partial Public Class Form90
         data_adapter = New SqlDataAdapter(sql_query, m_ConnectString)
         data_set = New DataSet
         data_adapter.Fill(data_set)
+        db_cn.Close()
         data_table = data_set.Tables(0)
         Label78.DataBindings.Clear()
         DomainUpDown1.DataBindings.Clear()
@@ -441,7 +442,7 @@ Partial Public Class Form90
                 MenuItem7.Enabled = False
             End If
         Else
-            Me.Cursor = Cursors.Default
+            clear_voucher()
         End If
     End Sub
 
@@ -486,6 +487,7 @@ Partial Public Class Form90
         data_set = New DataSet
 
         data_adapter.Fill(data_set)
+        db_cn.Close()
         DisplayResults()
         DataGrid1.DataSource = data_set.Tables(0)
         data_table = data_set.Tables(0)
@@ -512,12 +514,12 @@ Partial Public Class Form90
         End If
         ' balance is not recomputed here, so hh uses the balance left from the last Label15 or
         ' Label16 load, or 0 before any load. Unlike those loads, a positive total goes to Label10
-        ' and a negative one to Label9, and a negative hh keeps its sign.
+        ' and a negative one to Label9.
         hh = balance - c
         If hh > 0 Then
             Label11.Text = Format(hh, count)
         ElseIf hh < 0 Then
-            Label12.Text = Format(hh, count)
+            Label12.Text = Format(Math.Abs(hh), count)
         End If
     End Sub
     ''' <summary>
