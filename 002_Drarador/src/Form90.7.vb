@@ -240,6 +240,7 @@ Partial Public Class Form90
             data_adapter = New SqlDataAdapter(sqlQuery, m_ConnectString)
             data_set = New DataSet
             data_adapter.Fill(data_set)
+            myConn1.Close()
             DisplayResults()
             DataGrid1.DataSource = data_set.Tables(0)
             DateTimePicker1.Value = Now
@@ -256,6 +257,7 @@ Partial Public Class Form90
             da1 = New SqlDataAdapter(sqlQuery1, CSUD)
             dsq = New DataSet
             da1.Fill(dsq)
+            myConn.Close()
             num_rows1 = dsq.Tables(0).Rows.Count - 1
 
             bd = 0
@@ -293,6 +295,7 @@ Partial Public Class Form90
             myConn2.Open()
             da3 = New SqlDataAdapter(sqlQuery3, m_ConnectString)
             da3.Fill(ds)
+            myConn2.Close()
             DisplayResults()
             DataGrid1.DataSource = ds.Tables(0)
             ds3 = ds.Tables(0)
@@ -441,6 +444,7 @@ Partial Public Class Form90
         data_adapter = New SqlDataAdapter(sql_query, m_ConnectString)
         data_set = New DataSet
         data_adapter.Fill(data_set)
+        myConn1.Close()
         Dim num_rows As Integer = data_set.Tables(0).Rows.Count - 1
         data_table = data_set.Tables(0)
         Label78.DataBindings.Clear()
@@ -553,6 +557,8 @@ Partial Public Class Form90
             TextBox3.DataBindings.Clear()
             Label17.DataBindings.Clear()
             Label18.DataBindings.Clear()
+        Else
+            clear_voucher()
         End If
     End Sub
 
