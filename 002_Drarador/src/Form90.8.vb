@@ -274,7 +274,7 @@ Partial Public Class Form90
                             TextBox2.Text, date1,
                             "قبض قسط " & old_number, " ", Label78.Text, DomainUpDown1.Text, car, orderz, 0, 0, 0, ComboBox19.Text.Trim, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
-                ProgressBar1.Value = 50
+                ProgressBar1.Value = ProgressBar1.Maximum
                 get_newlists(old_number)
             End If
 
