@@ -239,14 +239,17 @@ Public Class Form91
                 ' This is the running balance, cumulative debit minus cumulative credit. Example:
                 ' debit 500, then credit 200, then credit 100 give 500, 300, 200.
                 trt6 = tdep - tcre
-                ' taa07 wins over taa09. When neither is positive, trt7 and trt8 still hold the
-                ' previous row's values because they are fields that are never reset per row.
+                ' taa07 wins over taa09. When neither is positive, trt7 and trt8 are cleared so
+                ' the row shows blanks.
                 If Val(data_row1("taa07")) > 0 Then
                     trt7 = "بطاقة تقسيط"
                     trt8 = data_row1("taa07")
                 ElseIf Val(data_row1("taa09")) > 0 Then
                     trt7 = "قبض قسط"
                     trt8 = data_row1("taa09")
+                Else
+                    trt7 = ""
+                    trt8 = 0
                 End If
 
                 ' Rows(i) is the row just added only because the grid was cleared at the start.
@@ -257,7 +260,7 @@ Public Class Form91
                 DataGridView1.Rows(i).Cells(3).Value = trt5
                 DataGridView1.Rows(i).Cells(4).Value = trt6
                 DataGridView1.Rows(i).Cells(5).Value = trt7
-                DataGridView1.Rows(i).Cells(6).Value = trt8
+                DataGridView1.Rows(i).Cells(6).Value = If(trt7 = "", "", CObj(trt8))
             Next
             ' These 26 blank rows give lap_datagridveiw1 an empty row to stop at.
             For i = 0 To 25
