@@ -44,9 +44,10 @@ Public Class Form94
     Public enddate As String
 
     ''' <summary>
-    ''' Opens whatever report mhm holds, and mhm is set by the MouseUp handler.
+    ''' Sets mhm from the clicked row, then opens whatever report mhm holds.
     ''' </summary>
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+        If e.RowIndex >= 0 Then mhm = CStr(DataGridView1.Item(1, e.RowIndex).Value)
         ToolStripMenuItem1_Click(sender, e)
     End Sub
 
@@ -143,7 +144,7 @@ Public Class Form94
             Try
                 ' Column index 1 is Column15 by position in the grid, and it holds taa01.
                 ' Reordering the grid columns changes which value is taken as the report to open.
-                mhm = DataGridView1.Item(1, ccc).Value.ToString
+                mhm = CStr(DataGridView1.Item(1, ccc).Value)
             Catch ex As Exception : Exit Sub : End Try
 
             If mhm = "" Then
