@@ -238,7 +238,7 @@ Public Class Form95
     Private Sub Label10_Click(sender As Object, e As EventArgs) Handles Label10.Click
         Try
             Me.ListBox2.Items.Clear()
-            strSQL1 = "select * from drarador45 order by drarador45 asc"
+            strSQL1 = "select * from drarador45 order by taa07 asc"
             data_adapter1 = New SqlDataAdapter(strSQL1, CSUD)
             data_set1 = New DataSet
             data_adapter1.Fill(data_set1)
