@@ -116,18 +116,19 @@ Partial Public Class Form96
                 End If
 
             End If
-            Dim cn As New SqlConnection(CSUD)
-            cn.Open()
-            Dim adb As New SqlDataAdapter(cmd, CSUD)
-            ' All five parameters are always added, even when the chosen query does not use them.
-            ' If() replaces Nothing with an empty string.
-            adb.SelectCommand.Parameters.AddWithValue("@strtdate", If(strtdate, ""))
-            adb.SelectCommand.Parameters.AddWithValue("@enddate", If(enddate, ""))
-            adb.SelectCommand.Parameters.AddWithValue("@tas1", If(tas1, ""))
-            adb.SelectCommand.Parameters.AddWithValue("@tas2", If(tas2, ""))
-            adb.SelectCommand.Parameters.AddWithValue("@tas3", If(tas3, ""))
-            BK = New DataSet
-            adb.Fill(BK)
+            Using cn As New SqlConnection(CSUD)
+                cn.Open()
+                Dim adb As New SqlDataAdapter(cmd, CSUD)
+                ' All five parameters are always added, even when the chosen query does not use them.
+                ' If() replaces Nothing with an empty string.
+                adb.SelectCommand.Parameters.AddWithValue("@strtdate", If(strtdate, ""))
+                adb.SelectCommand.Parameters.AddWithValue("@enddate", If(enddate, ""))
+                adb.SelectCommand.Parameters.AddWithValue("@tas1", If(tas1, ""))
+                adb.SelectCommand.Parameters.AddWithValue("@tas2", If(tas2, ""))
+                adb.SelectCommand.Parameters.AddWithValue("@tas3", If(tas3, ""))
+                BK = New DataSet
+                adb.Fill(BK)
+            End Using
             S = BK.Tables(0).Rows.Count - 1
 
             ' With no rows, the method returns before insert_record, so no tbalance row is written
@@ -229,6 +230,8 @@ Partial Public Class Form96
 
                     ' Debits raise the balance and credits lower it.
                     cam = cam + t1de - t1ce
+                    dtot = dtot + t1de
+                    ctot = ctot + t1ce
 
                     ' tcreddit holds the debit and tdebttt the credit. Only these display copies
                     ' are rounded through countn; cam keeps full precision for the next row.
@@ -287,6 +290,7 @@ Partial Public Class Form96
                 End If
 15:
             Next
+            dtot1 = dtot - ctot
             ' Written once per successful load, after all rows have been added.
             insert_record("tbalance", dtot.ToString, ctot.ToString, Math.Abs(dtot1).ToString, " ", strtdate, enddate, TextBox1.Text.Trim, cdat, camount)
         Catch ex As Exception
