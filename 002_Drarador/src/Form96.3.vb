@@ -214,7 +214,7 @@ Partial Public Class Form96
     '###################################################################################################
     Public Sub AutoNumberDataGridRows(ByVal dgv As DataGridView)
         Try
-            DataGridView2.RowHeadersWidth = 65
+            dgv.RowHeadersWidth = 65
             Dim RowNumber As Integer = 1
             For Each r As DataGridViewRow In dgv.Rows
                 ' The placeholder new row is skipped, so numbering runs 1 to N over real rows
