@@ -87,6 +87,7 @@ Partial Public Class Form98
             data_adapter.Fill(data_set)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         Dim i As Integer
@@ -339,6 +340,11 @@ Partial Public Class Form98
             ' A user whose urank is below the voucher's brank leaves here. That happens before the
             ' grid is filled, the totals are reset or any commands are enabled.
             If urank < DomainUpDown1.Text Then
+                Me.Cursor = Cursors.Default
+                Label78.DataBindings.Clear()
+                DomainUpDown1.DataBindings.Clear()
+                ComboBox5.DataBindings.Clear()
+                TextBox6.DataBindings.Clear()
                 Exit Sub
             End If
 
@@ -384,6 +390,12 @@ Partial Public Class Form98
                 GroupBox10.Visible = True
                 Button19.Select()
                 Me.Cursor = Cursors.Default
+                Label78.DataBindings.Clear()
+                DomainUpDown1.DataBindings.Clear()
+                ComboBox5.DataBindings.Clear()
+                TextBox6.DataBindings.Clear()
+                TextBox1.DataBindings.Clear()
+                DateTimePicker1.DataBindings.Clear()
                 Exit Sub
             Else
                 Modify_table(Modify_table(Modify_table(mony)))
