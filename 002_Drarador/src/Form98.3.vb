@@ -173,6 +173,8 @@ Partial Public Class Form98
             End If
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            ProgressBar1.Visible = False
             ' Rows inserted before the error stay in the tables.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "DorroRio - A1040")
         End Try
