@@ -24,8 +24,12 @@ Partial Public Class Form98
 
         tm = New DataSet
         adapter.Fill(tm)
+        connection1.Close()
 
         rec = tm.Tables(0).Rows.Count - 1
+        If rec < 0 Then
+            Exit Sub
+        End If
 
         Dim debts, creds As String
 
@@ -336,7 +340,7 @@ Partial Public Class Form98
 
             ' Moving past the last prepared account from ListBox5 shows the GroupBox9 prompt.
             ' Label49_Click sets new_acounts to 1, which stops the prompt from firing again.
-            If ListBox5.Items.Count - 1 > 0 AndAlso row > ListBox5.Items.Count - 1 And new_acounts = 0 Then
+            If ListBox5.Items.Count > 0 AndAlso row > ListBox5.Items.Count - 1 And new_acounts = 0 Then
                 GroupBox9.Visible = True
                 Button1.Select()
                 Exit Sub
@@ -366,7 +370,7 @@ Partial Public Class Form98
                 DataGrid1.Item(row, 3) = 1
                 DataGrid1.Item(row, 5) = "رصيد افتتاحي"
 
-                If last = 0 And new_acounts = 0 Then
+                If last = 0 And new_acounts = 0 AndAlso row < ListBox5.Items.Count Then
                     ' While last and new_acounts are 0, grid row n takes account n from ListBox5,
                     ' so the two stay index-aligned.
                     DataGrid1.Item(row, 4) = ListBox5.Items(row)
