@@ -301,7 +301,7 @@ Partial Public Class Form98
     End Sub
 
     Private Sub Label54_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label54.MouseMove
-        Label56.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
+        Label54.Font = New Font("Traditional Arabic", 14, FontStyle.Bold Or FontStyle.Underline)
     End Sub
 
     ''' <summary>
@@ -452,6 +452,7 @@ Partial Public Class Form98
             ListBox9.Focus()
 
         Catch ex As Exception
+            DataGrid1.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2370")
         End Try
     End Sub
