@@ -1565,7 +1565,7 @@ Module Module1
         Dim strSQL31 As String
         Dim strSQL30 As String
         Dim count1 As Integer
-        Dim kik As Integer   'كمية الوارد
+        Dim kik As Decimal   'كمية الوارد
         Dim mp As Decimal   'متوسط الوارد 
         Dim pay10 As Decimal   'اخر سعر شراء 
         Dim sell19 As Decimal   'اخر سعر بيع 
@@ -1743,9 +1743,8 @@ Module Module1
                 If Record_srch30 >= 0 Then
                     For j = 0 To Record_srch30
                         data_row_srch30 = data_set_srch30.Tables(0).Rows(j)
-                        ' kik is an Integer, so each step is rounded with banker's rounding: 0 +
-                        ' 2.5 stores 2 and 0 + 3.5 stores 4. kik is reset per store in the loop
-                        ' below, so only the per-store totals reach the table.
+                        ' kik is a Decimal, so fractional quantities are kept. kik is reset per
+                        ' store in the loop below, so only the per-store totals reach the table.
                         kik = kik + Val(data_row_srch30("a_in")) - Val(data_row_srch30("a_out"))
                         ' A row with no a_in updates pay10 from lpay. A row with a_in but no a_out
                         ' updates sell19 from lsel. Later rows overwrite earlier ones, and a row
