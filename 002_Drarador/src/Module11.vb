@@ -130,8 +130,9 @@ Module Module11
                 data_row3 = data_set3.Tables(0).Rows.Item(i)
                 Dname = data_row3.Item("dname")
 
-                ' With acc_code "X1" and dname "shop", this gives "X1@shop". Running this again
-                ' prefixes the name a second time, giving "X1@X1@shop".
+                ' With acc_code "X1" and dname "shop", this gives "X1@shop". When this runs again,
+                ' a name that already carries the prefix keeps its name and its stored usname.
+                If Dname.StartsWith(acc_code & "@", StringComparison.Ordinal) Then Continue For
                 DnameNew = acc_code & "@" & Dname
 
                 Call rename_database(Dname, DnameNew)
