@@ -84,6 +84,8 @@ Module Module13
                     GetNo = No1String & " بالمئة"
                 ElseIf (No2(0) <> "" And No2(1) <> "" And No2(2) <> "") Then
                     GetNo = No1String & " بالألف"
+                Else
+                    GetNo = No1String & " بالمئة"
                 End If
             Case 0
                 GetNo = No2(2) + No2(0) + No2(1)
