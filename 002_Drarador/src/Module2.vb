@@ -525,13 +525,13 @@ Module Module2
                 ' "1". The rows above are left for the name and captions.
                 If Mid(Temps, I, 1) = "0" Then
                     Dim Pen As Pen = New Pen(Color.Black, 1.0F)
-                    Dim p1 As Point = New Point(I, 27)
-                    Dim p2 As Point = New Point(I, 47)
+                    Dim p1 As Point = New Point(I - 1, 27)
+                    Dim p2 As Point = New Point(I - 1, 47)
                     g.DrawLine(Pen, p1, p2)
                 Else
                     Dim Pen As Pen = New Pen(Color.White, 1.0F)
-                    Dim p1 As Point = New Point(I, 27)
-                    Dim p2 As Point = New Point(I, 47)
+                    Dim p1 As Point = New Point(I - 1, 27)
+                    Dim p2 As Point = New Point(I - 1, 47)
                     g.DrawLine(Pen, p1, p2)
 
 
@@ -566,7 +566,12 @@ Module Module2
             txt_chack = txt_chack / 3
 
 
-            g.DrawString(TheText, New Font("Calibri", 9, FontStyle.Bold), New System.Drawing.SolidBrush(System.Drawing.Color.Black), txt_chack, 46)
+            Using f As New Font("Calibri", 9, FontStyle.Bold), sb As New System.Drawing.SolidBrush(System.Drawing.Color.Black)
+                g.DrawString(TheText, f, sb, txt_chack, 46)
+            End Using
+            b1.Dispose()
+            G_O.Dispose()
+            g.Dispose()
             Return bm
         Catch ex As Exception
             ' This message box is the only error report. The function then leaves the Try block
@@ -1101,13 +1106,13 @@ Module Module2
             ' Bars fill rows 0 to 20, which leaves the area below for the text line.
             If Mid(Temps, I, 1) = "0" Then
                 Dim Pen As Pen = New Pen(Color.Black, 1.0F)
-                Dim p1 As Point = New Point(I, 0)
-                Dim p2 As Point = New Point(I, 20)
+                Dim p1 As Point = New Point(I - 1, 0)
+                Dim p2 As Point = New Point(I - 1, 20)
                 g.DrawLine(Pen, p1, p2)
             Else
                 Dim Pen As Pen = New Pen(Color.White, 1.0F)
-                Dim p1 As Point = New Point(I, 0)
-                Dim p2 As Point = New Point(I, 20)
+                Dim p1 As Point = New Point(I - 1, 0)
+                Dim p2 As Point = New Point(I - 1, 20)
                 g.DrawLine(Pen, p1, p2)
             End If
 
@@ -1116,6 +1121,8 @@ Module Module2
         ' Centers the text by assuming about 8 pixels per character. For example, 12 characters on
         ' a 167-pixel image start at 83.5 - 48 = 35.5.
         g.DrawString(TheText, New Font("Arial", 10, FontStyle.Bold), New System.Drawing.SolidBrush(System.Drawing.Color.Black), (bm.Width / 2) - (TheText.Length / 2 * 8), 25)
+        b1.Dispose()
+        g.Dispose()
         Return bm
 
     End Function
