@@ -137,6 +137,7 @@ Partial Module Module3
             oComm.CommandText = "create table " & table_name & "(serial int not null Identity (1,1) primary key,rname varchar (150),rd varchar (50), rnumber varchar (50),declaration varchar (300),rsum varchar (50),ramo varchar (50),dedate varchar (10),rmade varchar (50),carde varchar(MAX),bname varchar (50),brank int)"
             oComm.ExecuteNonQuery()
         Catch ex As Exception
+        Finally
             oCmd.Connection.Close()
 
         End Try
