@@ -36,10 +36,10 @@ Partial Module Module3
                 data_row2 = data_set2.Tables(0).Rows(i)
                 vserial = data_row2.Item("serial")
                 If (data_row2.Item("mchek") = 1 Or data_row2.Item("mchek") = 4 Or data_row2.Item("mchek") = 5) Then
-                    ' Assigning a null unite3 to a String throws, which ends the whole pass at the
-                    ' Catch. Rows already written stay written, since each update commits on its
+                    ' A null unite3 is read as empty, so it is filled from unite1 below. Rows
+                    ' already written stay written, since each update commits on its
                     ' own connection.
-                    mnub = data_row2.Item("unite3")
+                    mnub = If(IsDBNull(data_row2.Item("unite3")), "", CStr(data_row2.Item("unite3")))
                     If mnub = "0" Or mnub = "" Then
                         mnub = data_row2.Item("unite1")
                     End If
