@@ -25,7 +25,9 @@ Partial Module Module3
 
             ' The table named with "10" must exist before insert_treetable3 runs. The old table is
             ' dropped before the rename because the rename reuses its name.
+            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
             insert_table5(name1 & "10")
+            If Not table_exists(name1 & "10") Then Exit Sub
 
             insert_treetable3(name1)
             delet_table(name1)
@@ -63,7 +65,9 @@ Partial Module Module3
                     oCmd = New SqlCommand
                     oCmd.Connection = New SqlConnection(CSUD)
 
+                    If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
                     insert_table6(name1 & "10")
+                    If Not table_exists(name1 & "10") Then Continue For
                     insert_mat1(name1)
                     delet_table(name1)
 
@@ -274,12 +278,15 @@ Partial Module Module3
             oCmd.Connection.Open()
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
+            insert_record_b_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1694")
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     '***********fix_table10************
+    ' Set by insert_record_b when an insert fails; fix_table10 clears it before copying rows.
+    Private insert_record_b_failed As Boolean
     Private Sub fix_table10(ByVal name1 As String)
         Try
             query1 = "select * from " & (name1)
@@ -287,9 +294,12 @@ Partial Module Module3
             data_set1 = New DataSet
             data_adapter1.Fill(data_set1)
             da1 = data_set1.Tables(0).Rows.Count - 1
-            ' insert_table_b reports its own errors in a message box and returns normally. If the
-            ' create fails, for example because the table already exists, the copy still runs.
+            ' insert_table_b reports its own errors in a message box and returns normally. A
+            ' leftover name & "10" table stops the rebuild, and so does a create that fails.
+            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
             insert_table_b(name1 & "10")
+            If Not table_exists(name1 & "10") Then Exit Sub
+            insert_record_b_failed = False
             For ii = 0 To da1
 
                 data_row1 = data_set1.Tables(0).Rows(ii)
@@ -305,7 +315,12 @@ Partial Module Module3
                                 "", "", "", "", "", "")
             Next
             ' An exception raised during the copy skips the drop and rename. The original table is
-            ' kept and the partly filled name & "10" table remains.
+            ' kept and the partly filled name & "10" table remains. A row that fails to insert
+            ' removes the copy and keeps the original table.
+            If insert_record_b_failed Then
+                delet_table(name1 & "10")
+                Exit Sub
+            End If
             delet_table(name1)
             rename_table(name1 & "10", name1)
 
@@ -313,6 +328,16 @@ Partial Module Module3
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1693")
         End Try
     End Sub
+
+    Private Function table_exists(ByVal t As String) As Boolean
+        Using con As New SqlConnection(CSUD)
+            con.Open()
+            Using cmd As New SqlCommand("select OBJECT_ID(@t)", con)
+                cmd.Parameters.AddWithValue("@t", t)
+                Return Not IsDBNull(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
     '-------------------------------update_record_t22-------------------
     Sub update_record_t22(table_name As String, t1 As String, t2 As String, t3 As String, t4 As String, t5 As String, t6 As String, t7 As String, t8 As String, t9 As String, t10 As String, t11 As String, t12 As String, t13 As String, t14 As String, t15 As String, t16 As String, t17 As String, t18 As String, t19 As String, t20 As String, t21 As String, t22 As String, t23 As String, t24 As String, t25 As String, t26 As String, t27 As String, t28 As String, t29 As String, t30 As String, t31 As String, t32 As String, t33 As String, t34 As String, t35 As String, t36 As String, t37 As String, t38 As String, t39 As String, t40 As String, t41 As String, t42 As String, t43 As String, t44 As String, t45 As String, t46 As String, t47 As String, t48 As String, t49 As String, t50 As String, t51 As String, t52 As String, t53 As String, t54 As String, t55 As String, t56 As String, t57 As String, t58 As String, t59 As String, t60 As String, t61 As String, t62 As String, t63 As String, t64 As String, t65 As String, t66 As String, t67 As String, t68 As String, t69 As String, t70 As String, t71 As String, t72 As String, t73 As String, t74 As String, t75 As String, t76 As String, t77 As String, t78 As String, t79 As String, t80 As String, t81 As String, t82 As String, t83 As String, t84 As String)
         oCmd = New SqlCommand
@@ -488,7 +513,9 @@ Partial Module Module3
             data_adapter1.Fill(data_set1)
             da1 = data_set1.Tables(0).Rows.Count - 1
 
+            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
             insert_table51(name1 & "10")
+            If Not table_exists(name1 & "10") Then Exit Sub
             insert_treetable31(name1)
             delet_table(name1)
 
@@ -522,9 +549,8 @@ Partial Module Module3
                 If kk2 = 0 Then
                     data_row2 = data_set2.Tables(0).Rows(kk2)
 
-                    ' The update always goes to bill5, whatever t_name is, and matches by the
-                    ' serial read from t_name.
-                    update_record2("bill5", data_row2.Item("mname"), data_row1.Item("serial"))
+                    ' The update goes to t_name and matches by the serial read from t_name.
+                    update_record2(t_name, data_row2.Item("mname"), data_row1.Item("serial"))
                 End If
             Next
         Catch ex As Exception
@@ -557,6 +583,8 @@ Partial Module Module3
             oCmd.Connection.Close()
         End Try
     End Sub
+    ' Set by insert_record_a when an insert fails; fix_table11 clears it before copying rows.
+    Private insert_record_a_failed As Boolean
     ''' <summary>
     ''' Writes one row of 33 values to a table made by insert_table_a (debt to price, then acunt1 to
     ''' acunt20), in the table's column order.
@@ -570,6 +598,7 @@ Partial Module Module3
             oCmd.Connection.Open()
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
+            insert_record_a_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1699")
         Finally
             oCmd.Connection.Close()
