@@ -70,6 +70,10 @@ Partial Module Module3
             For rr = 0 To kk300
                 data_row300 = data_set300.Tables(0).Rows(rr)
 
+                aace = ""
+                aace1 = ""
+                cash = ""
+                ajr = ""
                 If data_row300.Item("bkind") = "مبيع نقدي" Then
                     aace = "Cash sales"
                     aace1 = "i2"
@@ -128,6 +132,8 @@ Partial Module Module3
             For rr = 0 To kk300
                 data_row300 = data_set300.Tables(0).Rows(rr)
 
+                aace = ""
+                aace1 = ""
                 If data_row300.Item("bkind") = "مبيع نقدي" Then
                     aace = "Cash sales"
                     aace1 = "i2"
@@ -441,6 +447,7 @@ Partial Module Module3
                 ' Converts the price-level label to a numeric code from 0 to 9, in the order
                 ' listed. Matching is exact, and the half-wholesale label here has no space,
                 ' unlike the one matched in fixe_table_bill.
+                mg = CStr(data_row300.Item("trea1"))
                 If data_row300.Item("trea1") = "مستهلك" Then
                     mg = "0"
                 ElseIf data_row300.Item("trea1") = "مفرق" Then
