@@ -39,9 +39,11 @@ Partial Module Module3
                         p1 = CStr(data_row12.Item("trem10"))
                     ElseIf unit1 = unit13 Then
                         p1 = CStr(data_row12.Item("trem11"))
+                    Else
+                        p1 = Nothing
                     End If
                     mnum = CStr(data_row12.Item("mname"))
-                    update_record5("bill5", p1, serial)
+                    If p1 IsNot Nothing Then update_record5("bill5", p1, serial)
                 End If
             Next
 
@@ -54,6 +56,8 @@ Partial Module Module3
             For i = 0 To kk1
                 data_row1 = data_set1.Tables(0).Rows(i)
                 b6 = CStr(data_row1.Item("mcom"))
+                mnum = CStr(data_row1.Item("mname"))
+                p1 = CStr(data_row1.Item("mnumber"))
                 b6 = Modify_table(b6)
                 b6 = Modify_table(b6)
                 b6 = Modify_table(b6)
