@@ -219,7 +219,8 @@ Partial Module Module3
                 If debt = "" Or debt = " " Then
                     ' The zero is passed as a number, not as text.
                     update_record31("daily", "debt", 0, "serial", serial)
-                ElseIf credit = "" Or credit = " " Then
+                End If
+                If credit = "" Or credit = " " Then
                     update_record31("daily", "credit", 0, "serial", serial)
                 End If
 
