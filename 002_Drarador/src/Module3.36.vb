@@ -339,7 +339,7 @@ Partial Module Module3
         Try
             Dim ser As Integer
             Dim ser1 As Integer
-            strSQL1 = "select * from bill2 where bill31 = '1' "
+            strSQL1 = "select * from bill2 where bill31 = '1' order by bnumber, serial"
             data_adapter1 = New SqlClient.SqlDataAdapter(strSQL1, CSUD)
             data_set1 = New DataSet
             data_adapter1.Fill(data_set1)
