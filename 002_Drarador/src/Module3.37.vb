@@ -200,21 +200,23 @@ Partial Module Module3
                 t = Modify_table(data_row13.Item("acom"))
                 t = Modify_table(t)
                 t = Modify_table(t)
-                ' There is no empty-name check here. An empty acom gives a failing query, so the
-                ' Catch skips the rest of the accounts and the bond3 updates as well.
-                strSQL14 = "select * from " + t + " where bkind = 'دفع' "
-                data_adapter14 = New SqlClient.SqlDataAdapter(strSQL14, CSUD)
-                data_set14 = New DataSet()
-                data_adapter14.Fill(data_set14)
-                kk14 = data_set14.Tables(0).Rows.Count - 1
+                ' Rows whose acom column gives no table name are skipped, so an empty name does not
+                ' reach the query and stop the rest of the accounts and the bond3 updates.
+                If t <> "" Then
+                    strSQL14 = "select * from " + t + " where bkind = 'دفع' "
+                    data_adapter14 = New SqlClient.SqlDataAdapter(strSQL14, CSUD)
+                    data_set14 = New DataSet()
+                    data_adapter14.Fill(data_set14)
+                    kk14 = data_set14.Tables(0).Rows.Count - 1
 
-                For i = 0 To kk14
-                    data_row14 = data_set14.Tables(0).Rows(i)
-                    ' acunt11 and acunt13 carry the fund name in both languages, and acunt7 is set
-                    ' to k4 in the same call.
-                    update_record19(t, "serial", data_row14.Item("serial"), "acunt11", "الرئيسي", "acunt13", "Main", "acunt7", "k4")
+                    For i = 0 To kk14
+                        data_row14 = data_set14.Tables(0).Rows(i)
+                        ' acunt11 and acunt13 carry the fund name in both languages, and acunt7 is set
+                        ' to k4 in the same call.
+                        update_record19(t, "serial", data_row14.Item("serial"), "acunt11", "الرئيسي", "acunt13", "Main", "acunt7", "k4")
 
-                Next
+                    Next
+                End If
 
             Next
 
