@@ -14,10 +14,11 @@ Partial Module Module3
         For i As Integer = 0 To values.Length - 1
             ' Names start at 1 to follow the caller's t1..tN, so @p5 carries t5.
             names(i) = "@p" & (i + 1)
-            ' CStr turns every argument into text, so Decimal and Integer values are bound as
-            ' strings and the server converts them to the column types. A Nothing string becomes
-            ' "" here, so a null argument is stored as an empty string, never as NULL.
-            cmd.Parameters.AddWithValue(names(i), If(CStr(values(i)), ""))
+            ' Decimal values are bound as they are. CStr turns every other argument into text, so
+            ' Integer values are bound as strings and the server converts them to the column types.
+            ' A Nothing string becomes "" here, so a null argument is stored as an empty string,
+            ' never as NULL.
+            cmd.Parameters.AddWithValue(names(i), If(TypeOf values(i) Is Decimal, values(i), If(CStr(values(i)), "")))
         Next
         ' No column list is given, so the values fill the table's columns in their declared order,
         ' and the number and order of values must match the table. With three values the text is
