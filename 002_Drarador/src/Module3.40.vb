@@ -198,6 +198,8 @@ Partial Module Module3
             For bb = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(bb)
                 nn = data_row2("serial")
+                ou = ""
+                su = ""
                 r1 = data_row2("unite2")
                 strSQL3 = "select * from unites where uname = @uname"
                 data_adapter3 = New SqlDataAdapter(strSQL3, CSUD)
