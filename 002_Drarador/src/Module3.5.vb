@@ -28,6 +28,7 @@ Partial Module Module3
         Catch ex As Exception
             ' Any failure here is swallowed with no message, including a table that already
             ' exists. Calling this again therefore leaves an existing table untouched.
+        Finally
             oCmd.Connection.Close()
         End Try
 
@@ -53,6 +54,7 @@ Partial Module Module3
 
         Catch ex As Exception
             ' As in insert_tablebill3, an existing table or any other error passes silently.
+        Finally
             oCmd.Connection.Close()
         End Try
 
@@ -224,6 +226,7 @@ Partial Module Module3
         Catch ex As Exception
             ' Any failure here is swallowed silently, so a second call on an existing table
             ' changes nothing.
+        Finally
             oCmd.Connection.Close()
         End Try
 
