@@ -98,6 +98,7 @@ Partial Module Module3
         Catch ex As Exception
             ' The exception is swallowed here, so the caller gets no sign that the table was not
             ' created, for example because the name already exists.
+        Finally
             oCmd.Connection.Close()
         End Try
 
@@ -118,6 +119,7 @@ Partial Module Module3
             txtCmd.CommandText = "create table " & table_name & "(serial int not null Identity (1,1) primary key,bnumber varchar (30) not null,acount varchar (100) not null,material varchar (100) not null,amo1 decimal (18,8),ppu1 decimal (18,8),sum1 decimal (18,8),amo2 decimal (18,8),ppu2 decimal (18,8),sum2 decimal (18,8),amo3 decimal (18,8),ppu3 decimal (18,8),sum3 decimal (18,8),amo4 decimal (18,8),ppu4 decimal (18,8),sum4 decimal (18,8),amo5 decimal (18,8),ppu5 decimal (18,8),sum5 decimal (18,8),amo6 decimal (18,8),ppu6 decimal (18,8),sum6 decimal (18,8),kind int,a_out decimal (18,8) not null,a_in decimal (18,8) not null,ppu  decimal (18,8) not null ,s_house varchar (50) not null,discount decimal (18,8) not null ,c_amount decimal (18,8) not null,bdate varchar (10) not null,payway varchar (5) not null,bkind varchar (15) not null,price  decimal (18,8) not null ,mmed  decimal (18,8) not null ,declaration varchar (300),scubnum varchar (20),fdiscount decimal (18,8) not null ,diskind int not null,msum decimal (18,8) not null ,profit decimal (18,8) not null ,transport decimal (18,8) not null ,place varchar (50),amo decimal (18,8) ,unite varchar (15),bname varchar (50),brank int,perprof varchar (20),gprof varchar (20),lpay varchar (20),lsel varchar (20),aco_bal varchar (20),opp_aco varchar (100),carde varchar(MAX),agent varchar (100),m_center varchar (100),m_discount varchar (100),m_tran varchar (100),v_end varchar (10),orderz int,air int)"
             txtCmd.ExecuteNonQuery()
         Catch ex As Exception
+        Finally
             oCmd.Connection.Close()
         End Try
 
@@ -137,6 +139,7 @@ Partial Module Module3
             txtCmd.ExecuteNonQuery()
         Catch ex As Exception
             ' A failed create is ignored without a message.
+        Finally
             oCmd.Connection.Close()
         End Try
 
@@ -154,6 +157,7 @@ Partial Module Module3
             txtCmd.ExecuteNonQuery()
         Catch ex As Exception
             ' A failed create is ignored without a message.
+        Finally
             oCmd.Connection.Close()
         End Try
 
@@ -173,6 +177,7 @@ Partial Module Module3
             txtCmd.ExecuteNonQuery()
         Catch ex As Exception
             ' A failed create is ignored without a message.
+        Finally
             oCmd.Connection.Close()
         End Try
 
