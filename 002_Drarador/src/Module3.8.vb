@@ -23,6 +23,7 @@ Partial Module Module3
             ' here without notice, so the caller cannot tell whether the table was made.
             oCmd.Connection.Close()
         Finally
+            oCmd.Connection.Close()
         End Try
     End Sub
     Public Sub insert_table6bill2(ByVal table_name As String)
@@ -40,6 +41,7 @@ Partial Module Module3
         Catch ex As Exception
             oCmd.Connection.Close()
         Finally
+            oCmd.Connection.Close()
         End Try
     End Sub
 
@@ -58,6 +60,7 @@ Partial Module Module3
         Catch ex As Exception
             oCmd.Connection.Close()
         Finally
+            oCmd.Connection.Close()
         End Try
     End Sub
 
@@ -75,6 +78,7 @@ Partial Module Module3
         Catch ex As Exception
             oCmd.Connection.Close()
         Finally
+            oCmd.Connection.Close()
         End Try
     End Sub
 
