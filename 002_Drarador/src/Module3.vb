@@ -413,6 +413,7 @@ Partial Module Module3
             For k = 0 To kk2
                 data_row2 = data_set2.Tables(0).Rows(k)
                 serial = data_row2.Item("serial")
+                uname1 = Nothing
 
                 If data_row2.Item("uname") = "قطعة" Then
                     uname1 = "Piece"
