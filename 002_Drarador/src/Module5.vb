@@ -132,9 +132,10 @@ Module Module5
                     MCH6 = 0
                     MCH5 = 0
                     MCH4 = 0
-                    MCH3 = M6.Substring(M6.Length - 4, 1)
-                    MCH2 = M6.Substring(M6.Length - 5, 1)
-                    MCH1 = M6.Substring(M6.Length - 6, 1)
+                    Dim m6pad As String = M6.PadRight(6, "0"c)
+                    MCH3 = m6pad.Substring(m6pad.Length - 4, 1)
+                    MCH2 = m6pad.Substring(m6pad.Length - 5, 1)
+                    MCH1 = m6pad.Substring(m6pad.Length - 6, 1)
                 End Try
             Next
             If AA2 = "N1" Then
@@ -616,11 +617,11 @@ Module Module5
 
                     If (r.Item("bkind") = "مرتجع شراء آجل" Or r.Item("bkind") = "مرتجع شراء نقدي") AndAlso matr6 = "0" Then
                         If r.Item("bkind") = "مرتجع شراء آجل" Then
-                            r.Item("bkind") = "i7"
+                            r.Item("mat11") = "i7"
 
                             update_record6(app, "i7", r.Item("serial"))
                         ElseIf r.Item("bkind") = "مرتجع شراء نقدي" Then
-                            r.Item("bkind") = "i8"
+                            r.Item("mat11") = "i8"
                             update_record6(app, "i8", r.Item("serial"))
                         End If
                     End If
@@ -819,6 +820,8 @@ Module Module5
                             percn = 0
                         ElseIf Not r.Item("msum") = 0 Then
                             percn = (aza * 100) / r.Item("msum")
+                        Else
+                            percn = 0
                         End If
                         If (r.Item("bkind") = "مناقلة إخراج") Then
                             aza = 0
@@ -1174,7 +1177,8 @@ Module Module5
                     total1 = 0
                     For i = 0 To Module5.kk202
                         Module5.data_row202 = Module5.data_set202.Tables(0).Rows(i)
-                        Module5.kmsh_i = total1 + Module5.data_row202.Item("a_in")
+                        total1 = total1 + Module5.data_row202.Item("a_in")
+                        Module5.kmsh_i = total1
                     Next
                 End If
                 kind1 = "مبيع آجل"
@@ -1193,9 +1197,11 @@ Module Module5
 
                     For i = 0 To Module5.kk203
                         Module5.data_row203 = Module5.data_set203.Tables(0).Rows(i)
-                        Module5.kmmb_i = total2 + Module5.data_row203.Item("a_out")
+                        total2 = total2 + Module5.data_row203.Item("a_out")
+                        Module5.kmmb_i = total2
                     Next
                 End If
+                Module5.cost_plastp_i = 0
                 If costmname <> "" Then
                     kind1 = "مبيع آجل"
                     kind2 = "مبيع نقدي"
