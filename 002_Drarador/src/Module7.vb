@@ -157,6 +157,8 @@ Module Module7
 
 
         Catch ex As Exception
+            ' A failed write leaves the shared port open; it is closed here so the next call can set it up again.
+            If SerialPort.PortOpen = True Then SerialPort.PortOpen = False
 
             ' Any exception from the serial steps shows two message boxes, first this fixed notice
             ' and then the exception text.
@@ -242,6 +244,7 @@ Module Module7
 
 
         Catch ex As Exception
+            If SerialPort.PortOpen = True Then SerialPort.PortOpen = False
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - M1062")
         End Try
 
