@@ -6,7 +6,8 @@ Namespace My
 
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             ' Creates the key if absent, so OpenSubKey below does not return Nothing on first run.
-            My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
+            Using createdKey As RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(SettingsKey)
+            End Using
             Dim subKey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey(SettingsKey, True)
             ' A missing value falls back to English.
             Dim Language As String = CStr(subKey.GetValue("Program Language", "En"))
