@@ -166,9 +166,9 @@ Partial Public Class form253
             End If
 
             If bas377 = "" Then
-                ComboBox3.Text = bas376
+                ComboBox11.Text = bas376
             Else
-                ComboBox3.Text = bas377
+                ComboBox11.Text = bas377
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2489")
