@@ -48,7 +48,7 @@ Partial Public Class form253
             Else
                 ' With no account in t2 there is no customer history to search, so the general
                 ' last sale is used.
-                If t2 = "" And t3 = "سعرآخر بيع للزبون" Then
+                If t2 = "" And (t3 = "سعرآخر بيع للزبون" Or t3 = "Last sale customer") Then
                     t3 = "آخر بيع"
                 End If
 
