@@ -70,11 +70,11 @@ Partial Public Class form253
                 If t2 = data_row1("unite1") Then
                     jobn = data_row1("mnumber")
                 ElseIf t2 = data_row1("unite2") Then
-                    jobn = data_row1("trem10")
+                    jobn = data_row1("trem10").ToString
                     ' An empty per-unit code falls back to mnumber.
                     If jobn = "" Then jobn = data_row1("mnumber")
                 ElseIf t2 = data_row1("unite3") Then
-                    jobn = data_row1("trem11")
+                    jobn = data_row1("trem11").ToString
                     If jobn = "" Then jobn = data_row1("mnumber")
                 Else
                     jobn = data_row1("mnumber")
