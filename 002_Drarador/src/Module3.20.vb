@@ -100,7 +100,7 @@ Partial Module Module3
             oCmd_process.CommandText = "create table " & SqlName(table_name) & "(serial int not null Identity (1,1) primary key,bar int, name varchar (200),number int ,employee varchar (200),dname varchar (50),sdate varchar (50))"
             oCmd_process.ExecuteNonQuery()
         Catch ex As Exception
-            ' The connection is closed here only when creation fails.
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub

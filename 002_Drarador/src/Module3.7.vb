@@ -145,6 +145,7 @@ bas1091 varchar(200),bas1092 varchar(200),bas1093 varchar(200),bas1094 varchar(2
         Catch ex As Exception
             ' Unlike insert_table72 and insert_record10, no message is shown. A create that fails,
             ' for example on an existing table name, returns without notice.
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
@@ -166,6 +167,7 @@ bas1091 varchar(200),bas1092 varchar(200),bas1093 varchar(200),bas1094 varchar(2
         Catch ex As Exception
             ' Failures after the connection opens are caught without a message, as in
             ' insert_billx2.
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
@@ -185,6 +187,7 @@ bas1091 varchar(200),bas1092 varchar(200),bas1093 varchar(200),bas1094 varchar(2
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
             ' A failed create returns here with no message to the user.
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
@@ -204,6 +207,7 @@ bas1091 varchar(200),bas1092 varchar(200),bas1093 varchar(200),bas1094 varchar(2
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
             ' A failed create returns here with no message to the user.
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
@@ -228,6 +232,7 @@ bas1091 varchar(200),bas1092 varchar(200),bas1093 varchar(200),bas1094 varchar(2
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
             ' A failed create returns here with no message to the user.
+        Finally
             oCmd.Connection.Close()
         End Try
     End Sub
