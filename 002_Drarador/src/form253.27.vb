@@ -248,7 +248,7 @@ Partial Public Class form253
             PictureBox4.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
             Dim data() As Byte = ms.ToArray()
             ms.Close()
-            Dim CN1 As New SqlConnection(CSUD)
+            Using CN1 As New SqlConnection(CSUD)
             Dim CMD As New SqlCommand
 
             Dim SQLstatement As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -258,6 +258,7 @@ Partial Public Class form253
             CN1.Open()
             objCmd.ExecuteNonQuery()
             CN1.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5353")
         End Try
@@ -287,6 +288,7 @@ Partial Public Class form253
             imgdata = ms.ToArray()
 
             conn = New SqlConnection(CSUD)
+            Using conn
             cmd = New SqlCommand("INSERT INTO drarador_phqr (photo,taa01,taa02,taa03) VALUES ( @Image,@taa01,@taa02,@taa03)", conn)
             param = New SqlParameter("@Image", SqlDbType.Image, imgdata.Length)
             param.Value = imgdata
@@ -297,6 +299,7 @@ Partial Public Class form253
             conn.Open()
             cmd.ExecuteNonQuery()
             conn.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5353")
         End Try
@@ -316,7 +319,7 @@ Partial Public Class form253
                 PictureBox1.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Dim data() As Byte = ms.ToArray()
                 ms.Close()
-                Dim CN1 As New SqlConnection(CSUD)
+                Using CN1 As New SqlConnection(CSUD)
                 Dim CMD As New SqlCommand
 
                 Dim SQLstatement As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -326,6 +329,7 @@ Partial Public Class form253
                 CN1.Open()
                 objCmd.ExecuteNonQuery()
                 CN1.Close()
+                End Using
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5208")
             End Try
@@ -341,7 +345,7 @@ Partial Public Class form253
                     End If
                     Dim data1() As Byte = ms1.ToArray()
                     ms1.Close()
-                    Dim CN11 As New SqlConnection(CSUD)
+                    Using CN11 As New SqlConnection(CSUD)
                     Dim CMD1 As New SqlCommand
 
                     Dim SQLstatement1 As String = "INSERT INTO hamzaphp1(Photo)VALUES (@Photo)"
@@ -351,6 +355,7 @@ Partial Public Class form253
                     CN11.Open()
                     objCmd1.ExecuteNonQuery()
                     CN11.Close()
+                    End Using
 
                 End If
             Catch ex As Exception
@@ -365,7 +370,7 @@ Partial Public Class form253
                 End If
                 Dim data() As Byte = ms.ToArray()
                 ms.Close()
-                Dim CN1 As New SqlConnection(CSUD)
+                Using CN1 As New SqlConnection(CSUD)
                 Dim cmd As New SqlCommand
 
                 Dim SQLstatement As String = "INSERT INTO hamzaphp(Photo)VALUES (@Photo)"
@@ -375,6 +380,7 @@ Partial Public Class form253
                 CN1.Open()
                 objCmd.ExecuteNonQuery()
                 CN1.Close()
+                End Using
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5207")
             End Try

@@ -1084,7 +1084,7 @@ Partial Public Class form253
                 extra_type = data_row12.Item("taa464")
                 extra_size = data_row12.Item("taa465")
                 extra_weight = data_row12.Item("taa466")
-                extra_more = data_row12.Item("taa467")
+                row_align = data_row12.Item("taa467")
                 Dim print_tax13aa As System.Drawing.Font = New System.Drawing.Font(font_name, font_size, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
                 Dim center_tax13aa As StringFormat = New StringFormat(0, 1)
                 If row_align = "1" Then
@@ -1687,9 +1687,9 @@ Partial Public Class form253
                 ' Both ends are inclusive. cr11 must be a valid row index of DataGridView1,
                 ' because the last page reads up to and including it.
                 For i1 As Integer = from_row To to_row
-                    ' Columns are visited from the last one down to 0. The order only matters
-                    ' where two branches draw into the same rectangle, as columns 1 and 2 can when
-                    ' close_lan is "2"; the later draw lands on top.
+                    ' Columns are visited from the last one down to 0. The order would only matter
+                    ' where two branches drew into the same rectangle; the later draw would land
+                    ' on top.
                     For J As Integer = DataGridView1.ColumnCount - 1 To 0 Step -1
                         ' The DataGridView indexer takes the column first and the row second.
                         ' Every column's value is read, including columns that have no print
@@ -1697,7 +1697,7 @@ Partial Public Class form253
                         ' whole page then falls into the outer Catch.
                         p = DataGridView1(J, i1).Value
 
-                        ' Columns 7, 10, 11, 19, 22, 25 and 30 have empty branches. Indices that
+                        ' Columns 7, 10, 11, 19, 22 and 25 have empty branches. Indices that
                         ' are not listed at all, such as 24, 32 and 33, or anything above 34, fall
                         ' through. Either way those grid values never reach the paper.
                         If J = 0 Then
@@ -1883,13 +1883,12 @@ Partial Public Class form253
                                     e.Graphics.DrawString(p, print_tax11924, Brushes.Black, New RectangleF(taa078 - 3, s, taa077, Convert.ToSingle(t)), center_tax11924)
                                 End If
                             End If
-                        ElseIf J = 29 Then
-                            If bas136 = "0" Or close_lan = "2" Then
+                        ElseIf J = 30 Then
+                            If bas136 = "0" And close_lan = "2" Then
                                 If taa076 = "1" Then
                                     e.Graphics.DrawString(p, print_tax11924, Brushes.Black, New RectangleF(taa078 - 3, s, taa077, Convert.ToSingle(t)), center_tax11924)
                                 End If
                             End If
-                        ElseIf J = 30 Then
                         ElseIf J = 31 Then
                             If taa081 = "1" Then
                                 e.Graphics.DrawString(p, print_tax11925, Brushes.Black, New RectangleF(taa083 - 3, s, taa082, Convert.ToSingle(t)), center_tax11925)
