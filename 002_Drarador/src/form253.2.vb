@@ -361,7 +361,7 @@ Partial Public Class form253
                 ea7 = Item.SubItems(4).Text.Trim()
                 fa7 = Item.SubItems(5).Text.Trim()
                 ga7 = Item.SubItems(6).Text.Trim()
-                ha7 = Item.SubItems(7).Text.Trim()
+                If Item.SubItems.Count > 7 Then ha7 = Item.SubItems(7).Text.Trim()
             Next
             TextBox43.Text = ca7
             ' Setting TextBox44 raises TextChanged, which may show the list again. That is why the

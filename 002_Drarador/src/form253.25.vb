@@ -10,6 +10,9 @@ Imports System.Management
 Partial Public Class form253
     Inherits System.Windows.Forms.Form
 
+    ' Set by Delet_record90 when a delete fails, so the delete of the invoice does not report success.
+    Dim del_fail As Boolean
+
     ''' <summary>
     ''' Deletes the current sales invoice (now_number_bill) and everything posted for it. Each step
     ''' deletes rows for the three type values "i1", "i2" and "i18", so all kinds of the same number
@@ -69,6 +72,7 @@ Partial Public Class form253
                 ' The Finally block restores the cursor on every exit path, including the early
                 ' Exit Sub calls.
                 Me.Cursor = Cursors.WaitCursor
+                del_fail = False
 
                 ' Only invoice lines whose bill31 is empty text are loaded. Lines with NULL or any
                 ' other bill31 value are not walked below.
@@ -387,8 +391,10 @@ Partial Public Class form253
             Cler_datagrid()
 
             ' Each Delet_record90 call shows its own error and returns normally. A failed single
-            ' delete therefore does not stop later steps or reach the Catch below.
-            MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            ' delete does not stop later steps, but the success message is then not shown.
+            If Not del_fail Then
+                MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
             Exit Sub
         Catch ex As Exception
             ' This Catch handles errors raised in this method itself, such as the select or a
@@ -448,6 +454,7 @@ Partial Public Class form253
             oCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4493")
+            del_fail = True
         Finally
             oCmd.Connection.Close()
         End Try
