@@ -126,11 +126,10 @@ Partial Public Class Form103
             Else
                 Me.ComboBox3.Text = bas61
             End If
-            ' This block runs after the one above, so its value is the one ComboBox3 keeps.
             If bas377 = "" Then
-                Me.ComboBox3.Text = bas376
+                Me.ComboBox11.Text = bas376
             Else
-                Me.ComboBox3.Text = bas377
+                Me.ComboBox11.Text = bas377
             End If
         Catch ex As Exception
             MsgBox(ex.Message, 48, "DorroRio - A2489")

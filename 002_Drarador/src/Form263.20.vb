@@ -134,11 +134,10 @@ Partial Public Class Form263
             Else
                 ComboBox3.Text = bas61
             End If
-            ' This check runs after the one above, so its result is what ComboBox3 finally shows.
             If bas377 = "" Then
-                ComboBox3.Text = bas376
+                ComboBox11.Text = bas376
             Else
-                ComboBox3.Text = bas377
+                ComboBox11.Text = bas377
             End If
 
         Catch ex As Exception
