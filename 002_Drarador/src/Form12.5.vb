@@ -380,6 +380,8 @@ Partial Public Class Form12
 				If da34 >= 0 Then
 					data_row34 = data_set34.Tables(0).Rows(da34)
 					pmony2 = data_row34("lsel")
+				Else
+					pmony2 = "0"
 				End If
 				If pmony2 = "" Then
 					pmony2 = "0"

@@ -308,6 +308,8 @@ Partial Public Class Form251
                 If da34 >= 0 Then
                     data_row34 = data_set34.Tables(0).Rows(da34)
                     pmony2 = data_row34("lsel")
+                Else
+                    pmony2 = "0"
                 End If
                 If pmony2 = "" Then
                     pmony2 = "0"
