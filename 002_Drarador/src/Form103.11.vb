@@ -780,7 +780,11 @@ Partial Public Class Form103
                                     Else
                                         DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = "0"
                                     End If
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                    If bas28 = "0" Then
+                                        DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = "1"
+                                    Else
+                                        DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                    End If
 
                                     Dim cost_item1 As Decimal = cost * 1
                                     Dim cost_item As Decimal

@@ -326,8 +326,13 @@ Partial Public Class Form167
                             Else
                                 DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = "0"
                             End If
-                            ' This branch always takes trem27, whatever bas28 holds.
-                            DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                            ' As for the first item, Column28 takes "1" when bas28 is "0" and
+                            ' trem27 otherwise.
+                            If bas28 = "0" Then
+                                DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = "1"
+                            Else
+                                DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                            End If
 
                         End If
 ' A blank item code also jumps here, and from either branch this label moves on to the

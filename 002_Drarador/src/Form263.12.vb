@@ -635,7 +635,6 @@ Partial Public Class Form263
                                             DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
-                                            DataGridView1.Rows.Add(kk3)
                                         End If
 
                                         strsql14 = "select * from treetable1 where mname = @mname"
@@ -921,9 +920,13 @@ Partial Public Class Form263
                                         DataGridView1.Rows(mow_data1_row).Cells("Column24").Value = "0"
                                     End If
 
-                                    ' Unlike the first item's path, later items always take trem27
-                                    ' here, whatever bas28 holds.
-                                    DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                    ' As for the first item, Column28 takes "1" when bas28 is "0"
+                                    ' and trem27 otherwise.
+                                    If bas28 = "0" Then
+                                        DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = "1"
+                                    Else
+                                        DataGridView1.Rows(mow_data1_row).Cells("Column28").Value = data_row11("trem27")
+                                    End If
 
 
 
