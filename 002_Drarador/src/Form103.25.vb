@@ -20,6 +20,9 @@ Imports System.Windows.Forms
 Partial Public Class Form103
     Inherits System.Windows.Forms.Form
 
+    ' Set by Delet_record90 when a delete fails, so the delete of the invoice does not report success.
+    Dim del_fail As Boolean
+
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Dim acount, opp_acount, customer1_name, m_center, acount1, opp_aco, m_discount, m_tran, amo4 As String
         Try
@@ -49,6 +52,7 @@ Partial Public Class Form103
 
                 Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "فواتير المبيعات", "Sales invoices", reselw, rsbar, now_number_bill, Drarador_PC_Name, Drarador_IP_Address, tarkhname, "", "", "", "", "", "", "", "", "", "")
                 Cursor = Cursors.WaitCursor
+                del_fail = False
                 Dim tbba_04, com_acc, tt_acc As String
                 strSQL89 = "select * from bill2 where bill31='' and bnumber = @bnumber "
                 data_adapter89 = New SqlDataAdapter(strSQL89, CSUD)
@@ -330,7 +334,9 @@ Partial Public Class Form103
             DomainUpDown1.Text = "1"
             Cler_datagrid()
 
-            MsgBox("تمت عملية الحذف بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
+            If Not del_fail Then
+                MsgBox("تمت عملية الحذف بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, vbExclamation, "DorroRio - A2562")
         Finally

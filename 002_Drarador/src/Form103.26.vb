@@ -48,6 +48,7 @@ Partial Public Class Form103
             oCmd1.ExecuteNonQuery()
         Catch myerror As Exception
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A4493")
+            del_fail = True
         Finally
             oCmd.Connection.Close()
         End Try

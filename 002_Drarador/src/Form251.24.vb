@@ -3,6 +3,9 @@ Imports System.Data.SqlClient
 Partial Public Class Form251
     Inherits System.Windows.Forms.Form
 
+    ' Set by Delet_record90 when a delete fails, so the delete of the invoice does not report success.
+    Dim del_fail As Boolean
+
     ''' <summary>
     ''' Deletes the open sales invoice and every ledger and journal row that carries its number,
     ''' then resets the form. Each delete opens its own connection and commits on its own, so a
@@ -36,6 +39,7 @@ Partial Public Class Form251
                 ' if a later step fails.
                 Insert_record_user("libraa21", 1, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm tt"), Format(Now, "HH:mm"), user_name, "حذف", "Delete", "فواتير المبيعات", "Sales invoices", reselw, rsbar, now_number_bill, Drarador_PC_Name, Drarador_IP_Address, tarkhname, "", "", "", "", "", "", "", "", "", "")
                 Me.Cursor = Cursors.WaitCursor
+                del_fail = False
                 ' The bill2 select and the bill2 deletes below pass the number through
                 ' Modify_num. The ledger deletes use now_number_bill unchanged.
                 strSQL89 = "select * from bill2 where bill31='' and bnumber = @bnumber "
@@ -264,7 +268,9 @@ Partial Public Class Form251
 
             Cler_datagrid()
 
-            MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
+            If Not del_fail Then
+                MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
         Catch ex As Exception
             ' Errors inside Delet_record90 are shown there and do not reach this handler, so
             ' the success message still appears after them. Errors caught here stop the
@@ -320,6 +326,7 @@ Partial Public Class Form251
             cmd2.ExecuteNonQuery()
         Catch myerror As Exception
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A4493")
+            del_fail = True
         Finally
             oCmd.Connection.Close()
         End Try

@@ -4,6 +4,8 @@ Imports System.Data.SqlClient
 Partial Public Class Form263
     Inherits System.Windows.Forms.Form
 
+    ' Set by Delet_record90 when a delete fails, so the delete of the invoice does not report success.
+    Dim del_fail As Boolean
 
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
 
@@ -41,6 +43,7 @@ Partial Public Class Form263
                    , Drarador_PC_Name, Drarador_IP_Address, Module12.tarkhname, "", "", "", "", "", "", "", "", "", "")
 
                 Me.Cursor = Cursors.WaitCursor
+                del_fail = False
                 ' Only rows with an empty bill31 are picked up. A null invoice number is sent as
                 ' an empty string.
                 strSQL89 = "select * from bill2 where bill31='' and bnumber = @bnumber "
@@ -335,7 +338,9 @@ Partial Public Class Form263
             TextBox18.Text = "0"
             DomainUpDown1.Text = "1"
             Cler_datagrid()
-            MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            If Not del_fail Then
+                MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            End If
 
         Catch ex As Exception
 
@@ -393,6 +398,7 @@ Partial Public Class Form263
         Catch ex As Exception
             ' Errors are shown and swallowed, so the calling sequence goes on to its next delete.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4493")
+            del_fail = True
         Finally
             ' Closes the connection whether or not the delete succeeded.
             oCmd.Connection.Close()
