@@ -6,7 +6,8 @@ Imports System.Reflection
 ' typed in full in Form103 and the point of sale's default branch under the English interface. The company gets its
 ' own accounts (34xx) and item (B34S, VAT 15) made through the chart of accounts and the items directory; the invoice
 ' options the screens read are set as the options screen (Form72) sets them. The VAT of a VAT invoice edited twice,
-' the customer typed in full in form253 and the goods-delivery account (4301) of a deleted delivery order. In Form103
+' the customer typed in full in form253, an earlier form253 sale picked by name and the goods-delivery account (4301)
+' of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
 ' item. The industrial sales invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's
 ' (Form143) line in a second unit, and an order's remaining amount typed with the divisor discount. A sales return's
@@ -162,6 +163,26 @@ Public Class SalesFaultsTests
         customer.Text = Acc("3402")
         Raise(customer, "OnLeave")
         Assert.Equal(Acc("3402"), Ctl(Of TextBox)(inv, "TextBox2").Text)
+        Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
+    End Sub
+
+    ' A cash customer's earlier form253 invoice (mobile TextBox43, name TextBox44) found by part of the name and picked
+    ' in the result list (ListView7, a sales row of seven columns): the mobile is filled in, with no message.
+    <Fact>
+    Public Sub AnEarlierSaleFoundByNameFillsTheCustomerInForm253()
+        bas750 = "1" : bas653 = "0" : bas785 = "0"
+        Dim inv = Open("form253", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0402"))
+        Ctl(Of TextBox)(inv, "TextBox43").Text = "0933444555"
+        Ctl(Of TextBox)(inv, "TextBox44").Text = "زبون نقدي ب34"
+        Picked(inv, "B34S")
+        Save(inv)
+        Ctl(Of TextBox)(inv, "TextBox43").Text = ""
+        Ctl(Of TextBox)(inv, "TextBox44").Text = "نقدي ب3"
+        Dim list = Ctl(Of ListView)(inv, "ListView7")
+        list.Items(0).Selected = True
+        boxes.Texts.Clear()
+        Raise(list, "OnDoubleClick")
+        Assert.Equal("0933444555", Ctl(Of TextBox)(inv, "TextBox43").Text)
         Assert.True(boxes.Texts.Count = 0, String.Join(" // ", boxes.Texts))
     End Sub
 
