@@ -616,6 +616,7 @@ Public Class Form99
                     End If
                 ElseIf RadioButton3.Checked = True Then
                     sub3 = data_row21("sub2")
+                    sub2 = data_row21("sub1")
                     ' A zero sub2 on the card falls back to a smaller unit, so sub3 is never zero
                     ' when it is used as a divisor below.
                     If sub3 = 0 Then
@@ -733,7 +734,7 @@ Public Class Form99
                     DataGridView1.Item(5, row1).Value = CDbl(amoo)
                 ElseIf RadioButton2.Checked = True Then
 
-                    DataGridView1.Item(5, row1).Value = CDbl(TextBox4.Text.Trim)
+                    DataGridView1.Item(5, row1).Value = Val(TextBox4.Text.Trim)
                 End If
                 DataGridView1.Item(6, row1).Value = CDbl(amo2.ToString(countn))
                 DataGridView1.Item(7, row1).Value = unit
@@ -756,11 +757,11 @@ Public Class Form99
                 DataGridView1.Rows.Add()
                 DataGridView1.Item(0, row1).Value = umat
                 DataGridView1.Item(1, row1).Value = umatn
-                DataGridView1.Item(2, row1).Value = amou1
+                DataGridView1.Item(2, row1).Value = amou1 / sub2
                 DataGridView1.Item(3, row1).Value = amo1
-                DataGridView1.Item(4, row1).Value = amo3
+                DataGridView1.Item(4, row1).Value = amo3 / sub2
                 If RadioButton1.Checked = True Then
-                    DataGridView1.Item(5, row1).Value = amoo
+                    DataGridView1.Item(5, row1).Value = amoo / sub2
                 ElseIf RadioButton2.Checked = True Then
 
                     DataGridView1.Item(5, row1).Value = Val(TextBox4.Text.Trim)
@@ -784,11 +785,11 @@ Public Class Form99
                 DataGridView1.Rows.Add()
                 DataGridView1.Item(0, row1).Value = umat
                 DataGridView1.Item(1, row1).Value = umatn
-                DataGridView1.Item(2, row1).Value = amou1
+                DataGridView1.Item(2, row1).Value = amou1 / sub3
                 DataGridView1.Item(3, row1).Value = amo1
-                DataGridView1.Item(4, row1).Value = amo3
+                DataGridView1.Item(4, row1).Value = amo3 / sub3
                 If RadioButton1.Checked = True Then
-                    DataGridView1.Item(5, row1).Value = amoo
+                    DataGridView1.Item(5, row1).Value = amoo / sub3
                 ElseIf RadioButton2.Checked = True Then
 
                     DataGridView1.Item(5, row1).Value = Val(TextBox4.Text.Trim)
