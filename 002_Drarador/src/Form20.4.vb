@@ -58,7 +58,7 @@ Partial Public Class Form20
                 DataGrid1.Item(RowIndex1, 3) = "رصيد افتتاحي"
                 ' While the grid follows ListBox5, row N takes the account at ListBox5 index N, so
                 ' the two must stay in the same order.
-                If last = 0 And new_acounts = 0 Then DataGrid1.Item(RowIndex1, 2) = ListBox5.Items(RowIndex1)
+                If last = 0 And new_acounts = 0 AndAlso RowIndex1 < ListBox5.Items.Count Then DataGrid1.Item(RowIndex1, 2) = ListBox5.Items(RowIndex1)
                 Return
             End If
             ' lin keeps the highest row index visited so far.

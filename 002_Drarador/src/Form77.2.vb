@@ -347,7 +347,7 @@ Partial Public Class Form77
             Dim data_set As New DataSet
             Dim strSQL As String, kk1 As Integer = 0
             ' The grid stays disabled while the picker is open. It is re-enabled on an empty
-            ' currency list, on Escape, or after a pick in column 1.
+            ' currency list or an error, on Escape, or after a pick in column 1.
             DataGridView2.Enabled = False
 
             ListBox1.Items.Clear()
@@ -373,6 +373,7 @@ Partial Public Class Form77
             ListBox1.SetSelected(0, True)
             ListBox1.Focus()
         Catch ex As Exception
+            DataGridView2.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2363")
         End Try
     End Sub

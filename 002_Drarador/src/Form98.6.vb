@@ -93,9 +93,8 @@ Partial Public Class Form98
     End Sub
 
     ''' <summary>
-    ''' Leaves the changes unstored: closes GroupBox6 and loads the stored entry again. The load leaves
-    ''' the bindings of ComboBox5 and TextBox6 in place when it stops early (mony empty), and adds
-    ''' them without clearing them first, so they are cleared here.
+    ''' Leaves the changes unstored: closes GroupBox6 and loads the stored entry again. The load adds
+    ''' the bindings of ComboBox5 and TextBox6 without clearing them first, so they are cleared here.
     ''' </summary>
     Private Sub Label39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label39.Click
         Label41_MouseMove(sender, Nothing)
