@@ -206,6 +206,31 @@ Public Class StockFaultsTests
         Assert.Equal("1-علبة", amo)
     End Sub
 
+    ' Stores > shortage report (Form99) of 4 pieces bought of an item of 2 pieces a box, no carton size and a limit of
+    ' 10: in the third unit the row is in boxes, stock 2, limit 5, shortage -3 (the carton fell back to pieces, and the
+    ' stock and limit stayed in pieces); on the typed quantity left empty, a day with no stock gives its row, no message.
+    <Fact>
+    Public Sub TheShortageReportShowsItsRowInTheChosenUnit()
+        Dim f = Company()
+        Dim item = Bought(f, "I99S1", "مادة نقص g3", 4, Nothing)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update treetable1 set unite1 = N'قطعة', unite2 = N'علبة', sub1 = '2', sub2 = '0', ulimit = '10' where mnumber = 'I99S1'", cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        WithScreens(Sub(boxes)
+                        Dim r = CType(Opened("Form99", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0605")), Form99)
+                        r.TextBox1.Text = item
+                        r.RadioButton3.Checked = True
+                        r.ToolStripButton1.PerformClick()
+                        Dim g = r.DataGridView1
+                        Assert.Equal({"2", "5", "-3", "علبة"}, {CStr(Val(CStr(g.Item(4, 0).Value))), CStr(Val(CStr(g.Item(5, 0).Value))), CStr(Val(CStr(g.Item(6, 0).Value))), CStr(g.Item(7, 0).Value)})
+                        r.RadioButton5.Checked = True : r.RadioButton2.Checked = True : r.CheckBox3.Checked = True
+                        r.DateTimePicker1.Value = Today.AddDays(-2) : r.DateTimePicker2.Value = Today.AddDays(-1)
+                        r.ToolStripButton1.PerformClick()
+                        Assert.True(boxes.Texts.Count = 0 AndAlso CStr(r.DataGridView1.Item(5, 0).Value) = "0", String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Invoices > material transfer (Form66): the transfer's out and in rows keep their quantities when
     ' Stores > item movement (Form35) recalculates the item (update_mat).
     <Fact>
