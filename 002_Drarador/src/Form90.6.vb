@@ -63,6 +63,7 @@ Partial Public Class Form90
             End If
         Catch gg As Exception
             MsgBox(gg.Message, MsgBoxStyle.Exclamation, "DorroRio - A2028")
+            get_order = -1
         End Try
     End Sub
     Private Sub Label55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label55.Click
@@ -70,6 +71,7 @@ Partial Public Class Form90
 
 
             chk_orderz("سند قبض قسط", TextBox1.Text)
+            If get_order = -1 Then Exit Sub
             If get_order = 1 Then
                 query69 = "select top 1 * from history order by bar DESC"
                 data_adapter69 = New SqlDataAdapter(query69, CSUD)
@@ -202,6 +204,8 @@ Partial Public Class Form90
                     End If
                 Catch gg As Exception
                     MsgBox(gg.Message, MsgBoxStyle.Exclamation, "DorroRio - A1991")
+                    ProgressBar1.Value = 0
+                    Exit Sub
                 End Try
             Next
             If gdep <> 0 Then
