@@ -46,6 +46,7 @@ Partial Public Class Form6
                 n2 = ComboBox19.Text.Trim
             End If
             chk_orderz("سند دفع", TextBox1.Text)
+            If get_order = -1 Then Exit Sub
             If get_order = 1 Then
                 query69 = "select top 1 * from history order by bar DESC"
                 data_adapter69 = New SqlDataAdapter(query69, CSUD)

@@ -227,7 +227,7 @@ Partial Public Class Form6
             If (kk1 = 0) Then
                 data_row1 = data_set1.Tables(0).Rows(kk1)
                 ' If bar is NULL, this conversion to String throws before get_order is set. The
-                ' Catch then shows A2026 and get_order keeps its previous value.
+                ' Catch then shows A2026 and sets get_order to -1, and the caller stops.
                 now_orderz = data_row1("bar")
                 get_order = 0
             Else
@@ -235,6 +235,7 @@ Partial Public Class Form6
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2026")
+            get_order = -1
         End Try
     End Sub
 

@@ -195,18 +195,20 @@ Partial Public Class Form8
             Dim count As Integer
             name1 = Modify_table(name1)
             cmd = "select * from" & " " & name1
-            Dim oConnection As New SqlClient.SqlConnection(CSUD)
-            oConnection.Open()
-            da25 = New SqlClient.SqlDataAdapter(cmd, CSUD)
-            dtset25 = New DataSet
-            da25.Fill(dtset25)
+            Using oConnection As New SqlClient.SqlConnection(CSUD)
+                oConnection.Open()
+                da25 = New SqlClient.SqlDataAdapter(cmd, oConnection)
+                dtset25 = New DataSet
+                da25.Fill(dtset25)
+            End Using
             count = dtset25.Tables(0).Rows.Count - 1
             If count < 0 Then
                 Label17.Text = "00.00"
                 Label18.Text = "00.00"
 
-                ' Leaves balance at the previous account's value, and DataGrid1_CurrentCellChanged
+                ' An empty ledger sets balance to zero, and DataGrid1_CurrentCellChanged
                 ' still subtracts the amounts from it.
+                balance = 0.0
                 Exit Sub
             Else
                 bd = 0.0

@@ -468,6 +468,7 @@ Partial Public Class Form90
                 data_adapter = New SqlClient.SqlDataAdapter(query, CSUD)
                 data_set = New DataSet()
                 data_adapter.Fill(data_set)
+                data_command.Close()
                 Dim k5 As Integer
                 k5 = data_set.Tables(0).Rows.Count - 1
             Catch ex As Exception
