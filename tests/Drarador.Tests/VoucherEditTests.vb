@@ -40,6 +40,74 @@ Public Class VoucherEditTests
                     End Sub)
     End Sub
 
+    ' Instalments > instalment receipt (Form90): with a credit of 500 on account 7281, a line of 100 on it and entering the
+    ' number box show the balance 500 unsigned; letters typed in the number box and left give no error; lines of 100
+    ' on 7281 and 50 on 7282 (no movements) show 150, not 7281's balance carried to 7282.
+    <Fact>
+    Public Sub AnInstalmentReceiptShowsEachAccountsBalance()
+        Dim f = Company()
+        Dim a = G2Account(f, "7281"), b = G2Account(f, "7282")
+        Dim t = Modify_table(Modify_table(Modify_table(a)))
+        If Rows("select * from [" & t & "]").Count = 0 Then
+            Exec("insert into [" & t & "] (debt, credit, acount, declaration, dedate, bkind) values ('0', '500', N'" & a & "', 'g1', '2026/01/01', 'g1')")
+        End If
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
+                        Dim onEvent = Sub(name As String) GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.TextBox1, {EventArgs.Empty})
+                        Dim lines = Sub(accounts As String(), amounts As String())
+                                        v.DataGrid1.Focus()
+                                        For row = 0 To accounts.Length - 1
+                                            Edit(v.DataGrid1, row, 0, amounts(row))
+                                            Edit(v.DataGrid1, row, 1, accounts(row))
+                                            v.DataGrid1.CurrentCell = New DataGridCell(row, 2)
+                                            Application.DoEvents()
+                                        Next
+                                    End Sub
+                        lines({a}, {"100"})
+                        onEvent("OnEnter")
+                        Dim entered = v.Label12.Text
+                        v.TextBox1.Text = "abc"
+                        onEvent("OnLeave")
+                        lines({a, b}, {"100", "50"})
+                        Assert.True(entered = Format(500, count) AndAlso v.Label12.Text = Format(150, count),
+                                    entered & " / " & v.Label12.Text & " / " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
+    ' Instalments > instalment receipt (Form90): a saved receipt of a higher rank (9) opened by its number while a
+    ' new line is typed shows no lines and can't be stored again; the typed line stayed on it with Edit enabled.
+    <Fact>
+    Public Sub AnInstalmentReceiptAboveTheUsersRankShowsNoLines()
+        Dim f = Company()
+        Dim a = G2Account(f, "7283")
+        WithScreens(Sub(boxes)
+                        If Rows("select * from drarador004 where taa02 = N'" & a & "'").Count = 0 Then
+                            Dim card = CType(Opened("Form89", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4001")), Form89)
+                            card.TextBox4.Text = a : card.TextBox14.Text = "1200"
+                            card.ToolStripButton2.PerformClick()
+                            card.Close()
+                        End If
+                        Dim v = CType(Opened("Form90", Sub() ProgramFixture.ClickMenu(f, "ButtonItem4002")), Form90)
+                        Dim number = v.TextBox1.Text
+                        For Each amount In {"40", "25"}
+                            v.DataGrid1.Focus()
+                            Edit(v.DataGrid1, 0, 0, amount)
+                            Edit(v.DataGrid1, 0, 1, a)
+                            v.DataGrid1.CurrentCell = New DataGridCell(0, 2)
+                            Application.DoEvents()
+                            If amount = "40" Then Click(v.Label21) : Click(v.Label51)
+                        Next
+                        Exec("update drarador005 set brank = '9' where acount = N'" & a & "'")
+                        v.TextBox1.Text = number
+                        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                            Invoke(v.TextBox1, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Assert.True(CType(v.DataGrid1.DataSource, DataTable).Rows.Count = 0 AndAlso Not v.Label25.Enabled AndAlso
+                                    Rows("select * from drarador005 where acount = N'" & a & "' and credit = '40'").Count > 0,
+                                    String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Vouchers > journal voucher (Form101): a saved voucher (100 received on one account, 100 paid on another)
     ' opened by its number, its amounts changed to 250 and saved with Edit and its Yes keeps its lines on those
     ' accounts with the new amounts.
