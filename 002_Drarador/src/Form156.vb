@@ -378,7 +378,7 @@ Public Class Form156
             Try
                 ' Stores the account name from column 1. The ledger lookup in
                 ' ToolStripMenuItem1_Click searches by this name.
-                mhm = DataGridView2.Item(1, ir).Value.ToString
+                mhm = CStr(DataGridView2.Item(1, ir).Value)
             Catch ex As Exception
                 Exit Sub
             End Try
