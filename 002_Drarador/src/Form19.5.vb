@@ -39,8 +39,8 @@ Partial Public Class Form19
     End Sub
     Public Sub AutoNumberDataGridRows(ByVal dgv As DataGridView)
         Try
-            ' The header width is set on DataGridView1 whatever grid is passed in.
-            DataGridView1.RowHeadersWidth = 60
+            ' The header width is set on the grid that is passed in.
+            dgv.RowHeadersWidth = 60
             Dim RowNumber As Integer = 1
             For Each row As DataGridViewRow In dgv.Rows
                 ' The placeholder row for new entries gets no number, so numbering runs from 1 to

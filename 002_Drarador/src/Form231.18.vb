@@ -776,7 +776,7 @@ Partial Public Class Form231
     ''' </summary>
     Sub AutoNumberDataGridRows2(ByVal dgv As DataGridView)
         Try
-            DataGridView2.RowHeadersWidth = 55
+            dgv.RowHeadersWidth = 55
             Dim i As Integer = 1
             For Each r As DataGridViewRow In dgv.Rows
                 If Not r.IsNewRow Then

@@ -280,7 +280,7 @@ Partial Public Class Form37
     End Sub
     Public Sub AutoNumberDataGridRows(ByVal dgv As DataGridView)
         Try
-            DataGridView1.RowHeadersWidth = 62
+            dgv.RowHeadersWidth = 62
             Dim i As Integer = 1
             ' The placeholder for a new row gets no number, so the numbering counts only real rows
             ' and starts at 1.

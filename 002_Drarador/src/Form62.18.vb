@@ -69,11 +69,11 @@ Partial Public Class Form62
     End Sub
     ''' <summary>
     ''' Numbers the rows of dgv from 1 and skips the new-row placeholder; the header width is set on
-    ''' DataGridView2.
+    ''' dgv.
     ''' </summary>
     Sub AutoNumberDataGridRows2(ByVal dgv As DataGridView)
         Try
-            DataGridView2.RowHeadersWidth = 55
+            dgv.RowHeadersWidth = 55
             Dim i As Integer = 1
             For Each r As DataGridViewRow In dgv.Rows
                 If Not r.IsNewRow Then

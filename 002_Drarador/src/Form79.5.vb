@@ -9,7 +9,7 @@ Partial Public Class Form79
 
         Try
 
-            DataGridView1.RowHeadersWidth = 75
+            dgv.RowHeadersWidth = 75
 
             Dim r As Integer = 1
 
