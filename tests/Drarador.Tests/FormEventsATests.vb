@@ -311,9 +311,33 @@ Public Class FormEventsATests
             f96.ToolStripButton1.PerformClick()
             Assert.Equal("دفتر استاذ للحساب " & customer, f96.Text)
             Assert.Contains(f96.DataGridView2.Rows.Cast(Of DataGridViewRow)(), Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) Val(Convert.ToString(c.Value)) = 250))
+            ' The ledger's balance record holds the period's credit total and difference (they stayed 0).
+            Dim da As New SqlDataAdapter("select * from tbalance where acount = @p0", CSQD)
+            da.SelectCommand.Parameters.AddWithValue("@p0", customer)
+            Dim ds As New DataSet
+            da.Fill(ds)
+            Dim bal = ds.Tables(0).Rows.Cast(Of DataRow)().Last()
+            Assert.Equal({0.0, 250.0, 250.0}, {Val(bal("bal1")), Val(bal("bal2")), Val(bal("bal3"))})
         Finally
             aml = 0
         End Try
+    End Sub
+
+    ' Form95's Label10 lists every maintenance customer company, a contract card's company (its card and staff rows)
+    ' among them (the list ordered by the table's name and failed: A2589).
+    <Fact>
+    Public Sub Form95_Label10_ListsTheContractCompanies()
+        Dim s = Open(Of Form210)("ButtonItem4")
+        GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s.DataGridView1, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        Application.DoEvents()
+        Dim c = Application.OpenForms.OfType(Of Form209)().Last()
+        c.ToolStripButton1.PerformClick()
+        c.TextBox1.Text = "FeContact" : c.TextBox2.Text = "FeMaintCo" : c.ComboBox3.Text = "KSA" : c.ComboBox4.Text = "Jeddah"
+        c.DataGridView1.Rows(0).Cells("Column2").Value = "FeEngineer"
+        c.ToolStripButton2.PerformClick()
+        Dim f = Open(Of Form95)("ButtonItem24")
+        ClickOn(f, "Label10")
+        Assert.Contains("FeMaintCo", f.ListBox2.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
     End Sub
 
     <Fact>
