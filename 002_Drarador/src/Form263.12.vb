@@ -100,7 +100,7 @@ Partial Public Class Form263
                                         ' Adds kk3 rows, one fewer than the number of components,
                                         ' because the first component uses the current row. For
                                         ' example, 3 components give kk3 = 2, so 2 rows are added.
-                                        DataGridView1.Rows.Add(kk3)
+                                        If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                     Else
                                         mow_data1_row1 = mow_data1_row1 + 1
                                     End If
@@ -632,7 +632,7 @@ Partial Public Class Form263
                                             ' Same bundle expansion as for the first item,
                                             ' starting at the current row.
                                             mow_data1_row1 = mow_data1_row + i1
-                                            DataGridView1.Rows.Add(kk3)
+                                            If kk3 > 0 Then DataGridView1.Rows.Add(kk3)
                                         Else
                                             mow_data1_row1 = mow_data1_row1 + 1
                                         End If
