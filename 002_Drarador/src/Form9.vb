@@ -189,9 +189,5 @@ Partial Public Class Form9
     ''' changes what is passed to the native function, so every caller must be kept in step with
     ''' this declaration.
     ''' </summary>
-    Private Declare Auto Function NativeActivateKeyboardLayout Lib "user32" Alias "ActivateKeyboardLayout" (ByVal HKL As IntPtr, ByVal flags As UInteger) As IntPtr
-    Public Shared Function ActivateKeyboardLayout(ByVal HKL As Long, ByVal flags As Long) As Long
-        Dim handle As IntPtr = If(IntPtr.Size = 4, New IntPtr(BitConverter.ToInt32(BitConverter.GetBytes(HKL), 0)), New IntPtr(HKL))
-        Return NativeActivateKeyboardLayout(handle, CUInt(flags And &HFFFFFFFFL)).ToInt64()
-    End Function
+    Declare Auto Function ActivateKeyboardLayout Lib "user32" (ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
 End Class

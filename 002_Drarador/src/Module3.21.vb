@@ -25,9 +25,7 @@ Partial Module Module3
 
             ' The table named with "10" must exist before insert_treetable3 runs. The old table is
             ' dropped before the rename because the rename reuses its name.
-            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-            insert_table5(name1 & "10")
-            If Not table_exists(name1 & "10") Then Exit Sub
+            If Not create_copy(name1, AddressOf insert_table5) Then Exit Sub
 
             insert_treetable3(name1)
             delet_table(name1)
@@ -65,9 +63,7 @@ Partial Module Module3
                     oCmd = New SqlCommand
                     oCmd.Connection = New SqlConnection(CSUD)
 
-                    If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-                    insert_table6(name1 & "10")
-                    If Not table_exists(name1 & "10") Then Continue For
+                    If Not create_copy(name1, AddressOf insert_table6) Then Continue For
                     insert_mat1(name1)
                     delet_table(name1)
 
@@ -278,15 +274,13 @@ Partial Module Module3
             oCmd.Connection.Open()
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
-            insert_record_b_failed = True
+            copy_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1694")
         Finally
             oCmd.Connection.Close()
         End Try
     End Sub
     '***********fix_table10************
-    ' Set by insert_record_b when an insert fails; fix_table10 clears it before copying rows.
-    Private insert_record_b_failed As Boolean
     Private Sub fix_table10(ByVal name1 As String)
         Try
             query1 = "select * from " & (name1)
@@ -296,10 +290,8 @@ Partial Module Module3
             da1 = data_set1.Tables(0).Rows.Count - 1
             ' insert_table_b reports its own errors in a message box and returns normally. A
             ' leftover name & "10" table stops the rebuild, and so does a create that fails.
-            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-            insert_table_b(name1 & "10")
-            If Not table_exists(name1 & "10") Then Exit Sub
-            insert_record_b_failed = False
+            If Not create_copy(name1, AddressOf insert_table_b) Then Exit Sub
+            copy_failed = False
             For ii = 0 To da1
 
                 data_row1 = data_set1.Tables(0).Rows(ii)
@@ -317,7 +309,7 @@ Partial Module Module3
             ' An exception raised during the copy skips the drop and rename. The original table is
             ' kept and the partly filled name & "10" table remains. A row that fails to insert
             ' removes the copy and keeps the original table.
-            If insert_record_b_failed Then
+            If copy_failed Then
                 delet_table(name1 & "10")
                 Exit Sub
             End If
@@ -328,6 +320,17 @@ Partial Module Module3
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1693")
         End Try
     End Sub
+
+    ' Set by insert_record_a, insert_record_b, insert_record6 and insert_record41 when a row fails to
+    ' insert; the table rebuilds clear it before they copy rows.
+    Private copy_failed As Boolean
+
+    ' Makes the copy name & "10" with create. A leftover copy throws; a create that fails returns False.
+    Private Function create_copy(ByVal name As String, ByVal create As Action(Of String)) As Boolean
+        If table_exists(name & "10") Then Throw New Exception(name & "10" & " already exists")
+        create(name & "10")
+        Return table_exists(name & "10")
+    End Function
 
     Private Function table_exists(ByVal t As String) As Boolean
         Using con As New SqlConnection(CSUD)
@@ -513,9 +516,7 @@ Partial Module Module3
             data_adapter1.Fill(data_set1)
             da1 = data_set1.Tables(0).Rows.Count - 1
 
-            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-            insert_table51(name1 & "10")
-            If Not table_exists(name1 & "10") Then Exit Sub
+            If Not create_copy(name1, AddressOf insert_table51) Then Exit Sub
             insert_treetable31(name1)
             delet_table(name1)
 
@@ -583,8 +584,6 @@ Partial Module Module3
             oCmd.Connection.Close()
         End Try
     End Sub
-    ' Set by insert_record_a when an insert fails; fix_table11 clears it before copying rows.
-    Private insert_record_a_failed As Boolean
     ''' <summary>
     ''' Writes one row of 33 values to a table made by insert_table_a (debt to price, then acunt1 to
     ''' acunt20), in the table's column order.
@@ -598,7 +597,7 @@ Partial Module Module3
             oCmd.Connection.Open()
             oCmd2.ExecuteNonQuery()
         Catch ex As Exception
-            insert_record_a_failed = True
+            copy_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1699")
         Finally
             oCmd.Connection.Close()

@@ -3,9 +3,6 @@ Imports System.Data.SqlClient
 
 Partial Module Module3
 
-    ' Set when the last call to insert_record41 could not add its row.
-    Private insert_record41_failed As Boolean
-
     ''' <summary>
     ''' Adds one row of 34 text values to table_name. Errors are shown as a message box and never
     ''' passed back to the caller.
@@ -33,12 +30,11 @@ Partial Module Module3
         Try
             ' The connection is opened inside the Try, so a failed open is reported the same way.
             ' Finally closes it on every path.
-            insert_record41_failed = False
             oCmd.Connection.Open()
             cmdd.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1702")
-            insert_record41_failed = True
+            copy_failed = True
         Finally
             oCmd.Connection.Close()
         End Try
@@ -57,9 +53,8 @@ Partial Module Module3
             data_set1 = New DataSet
             data_adapter1.Fill(data_set1) 'the all view  
             da1 = data_set1.Tables(0).Rows.Count - 1
-            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-            insert_table41(name1 & "10")
-            If Not table_exists(name1 & "10") Then Exit Sub
+            If Not create_copy(name1, AddressOf insert_table41) Then Exit Sub
+            copy_failed = False
             ' An empty source table gives da1 = -1, so no rows are copied, yet the empty copy
             ' still replaces the original.
             For ii As Integer = 0 To da1
@@ -69,7 +64,7 @@ Partial Module Module3
                 ' removes the partial copy and leaves the original table in place. The 14 row
                 ' values plus 20 empty strings make the 34 values insert_record41 always sends.
                 insert_record41(name1 & "10", data_row1("debt"), data_row1("credit"), data_row1("acount1"), data_row1("declaration"), data_row1("dedate"), data_row1("bkind"), data_row1("mony"), data_row1("bname"), data_row1("brank"), data_row1("carde"), data_row1("orderz"), data_row1("amo"), data_row1("amla"), data_row1("price"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
-                If insert_record41_failed Then
+                If copy_failed Then
                     delet_table(name1 & "10")
                     Exit Sub
                 End If
@@ -103,15 +98,13 @@ Partial Module Module3
                 name1 = Modify_table(name1)
                 oCmd = New SqlCommand()
                 oCmd.Connection = New SqlConnection(CSUD)
-                If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-                insert_table_a(name1 & "10")
-                If Not table_exists(name1 & "10") Then Exit Sub
+                If Not create_copy(name1, AddressOf insert_table_a) Then Exit Sub
                 query1 = "select * from " & name1   'query for each  
                 data_adapter1 = New SqlDataAdapter(query1, CSUD)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
                 da1 = data_set1.Tables(0).Rows.Count - 1
-                insert_record_a_failed = False
+                copy_failed = False
                 For ii As Integer = 0 To da1
                     'check take all data
                     data_row1 = data_set1.Tables(0).Rows(ii)
@@ -122,7 +115,7 @@ Partial Module Module3
                 ' Same order as Fix_daily: the copy is filled first, the old table is dropped,
                 ' then the copy takes its name. A row that fails to insert removes the copy and
                 ' keeps the original table.
-                If insert_record_a_failed Then
+                If copy_failed Then
                     delet_table(name1 & "10")
                     Exit Sub
                 End If

@@ -1,8 +1,6 @@
 Imports System.Data.SqlClient
 
 Partial Module Module3
-    ' Set by insert_record6 when an insert fails; fix_table13 clears it before copying rows.
-    Private insert_record6_failed As Boolean
     '-*****************************************************************************************-
     '-*****************************************************************************************-
 
@@ -41,7 +39,7 @@ Partial Module Module3
         Catch ex As Exception
             ' Errors are shown here and not rethrown. A caller looping over rows carries on with
             ' the next row after a failed insert.
-            insert_record6_failed = True
+            copy_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1965")
         Finally
             ' Runs on success and on failure, so the connection is released either way.
@@ -61,10 +59,8 @@ Partial Module Module3
             da1 = data_set1.Tables(0).Rows.Count - 1
             ' The new layout is built beside the old one under the name plus "10" (t becomes t10),
             ' so the old data stays readable while rows are copied.
-            insert_record6_failed = False
-            If table_exists(name1 & "10") Then Throw New Exception(name1 & "10" & " already exists")
-            insert_table341(name1 & "10")
-            If Not table_exists(name1 & "10") Then Exit Sub
+            copy_failed = False
+            If Not create_copy(name1, AddressOf insert_table341) Then Exit Sub
             For ii = 0 To da1
                 data_row1 = data_set1.Tables(0).Rows(ii)
                 ' Arguments follow the new table's column order, not the source's. The blank
@@ -116,7 +112,7 @@ Partial Module Module3
             ' Drop before rename: the rename needs the original name free. Between these two calls
             ' the original name does not exist. A row that fails to insert removes the copy and
             ' keeps the original table.
-            If insert_record6_failed Then
+            If copy_failed Then
                 delet_table(name1 & "10")
                 Exit Sub
             End If
