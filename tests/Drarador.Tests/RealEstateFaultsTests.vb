@@ -26,6 +26,18 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A rent of 1500.105 is written in words with its fraction, "مئة وخمسة" (Module13: a fraction with hundreds and units
+    ' but no tens matched no case and was dropped).
+    <Fact>
+    Public Sub ARentWithAFractionIsWrittenWithIt()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                        c.TextBox5.Text = "1500.105"
+                        Assert.Contains("وخمسة", c.Label17.Text)
+                    End Sub)
+    End Sub
+
     ' Delete on a new, empty lease deletes nothing (it deleted the lease shown before New).
     <Fact>
     Public Sub DeleteAfterNewLeavesTheLeaseShownBefore()

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ' Stock and manufacturing faults, each job driven through its screen from Form1's menus (accounts
-' 36xx and 42xx, items I36... and I42..., the company's first store, stores and items I72...).
+' 36xx, 42xx and 44xx, items I36..., I42... and G4K1, the company's first store, stores and items I72...).
 <Collection("program")>
 Public Class StockFaultsTests
     Private ReadOnly program As ProgramFixture
@@ -601,6 +601,55 @@ Public Class StockFaultsTests
                         r.ToolStripButton1.PerformClick()
                         Assert.Contains(r.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(x) CStr(x.Cells("Column20").Value) = "آجل")
                     End Sub)
+    End Sub
+
+    ' Invoices > goods-in invoice (Form177) whose row holds 2.5 pieces, then a purchase return of 1 piece whose row holds
+    ' mat11 "0" (as older versions saved it), and Stores > item movement (Form35), which recalculates the item (Module1's
+    ' Up_date_mat, Module5's update_mat): the return stays an out row of 1 (it took the previous row's quantities as an in
+    ' row) and the balance of the store the return offers is 1.5 (each step was rounded).
+    <Fact>
+    Public Sub FractionalStockAndAnOldPurchaseReturnKeepTheirQuantities()
+        Dim f = Company()
+        Dim acc = {Account(f, "4401", "مورد g4"), Account(f, "4402", "ادخال مواد g4"), Account(f, "4403", "الصندوق g4")}
+        Dim moves = Modify_table(Modify_table(Modify_table(Item(f, "G4K1", "قماش g4", acc(1)))))
+        Dim column = ""
+        Dim was = {bas510, bas513, bas511, bas656, bas657, bas10, repaybox, m_rebuy}
+        bas510 = 1 : bas513 = 1 : bas511 = If(bas511 = "", "120", bas511) : bas656 = If(bas656 = "", acc(1), bas656) : bas657 = acc(1)
+        bas10 = "0" : repaybox = acc(2) : m_rebuy = acc(1)
+        Try
+            WithScreens(Sub(boxes)
+                            ' A store's balance column follows its place in snumber order (Up_date_mat): trem34, trem41,
+                            ' then trem42 on.
+                            Dim r = CType(Opened("Form241", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0406")), Form241)
+                            Dim store = r.ComboBox2.Text
+                            r.Close()
+                            Dim place = Rows("select * from stores1 order by snumber").FindIndex(Function(x) CStr(x("sname")) = store)
+                            column = If(place = 0, "trem34", If(place = 1, "trem41", "trem" & (40 + place)))
+                            Dim g = CType(Opened("Form177", Sub() ProgramFixture.ClickMenu(f, "ButtonItem58")), Form177)
+                            g.ToolStripButton1.PerformClick()
+                            g.TextBox2.Text = acc(0) : g.ComboBox2.Text = store
+                            Edit(g.DataGridView1, "Column1", "G4K1") : Edit(g.DataGridView1, "Column3", "1") : Edit(g.DataGridView1, "Column7", "2")
+                            g.ToolStripButton2.PerformClick()
+                            r = CType(Opened("Form241", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0406")), Form241)
+                            Edit(r.DataGridView1, "Column1", "G4K1") : Edit(r.DataGridView1, "Column3", "1") : Edit(r.DataGridView1, "Column7", "2")
+                            r.ComboBox1.Text = "نقدي" : r.ComboBox2.Text = store
+                            r.ToolStripButton2.PerformClick()
+                            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update " & moves & " set amo = '2.5' where bkind = N'فاتورة ادخال'", cn)
+                                cn.Open() : cmd.ExecuteNonQuery()
+                                cmd.CommandText = "update " & moves & " set mat11 = '0' where bkind = N'مرتجع شراء نقدي'"
+                                cmd.ExecuteNonQuery()
+                            End Using
+                            Dim m = CType(Opened("Form35", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0602")), Form35)
+                            m.Label26.Text = "G4K1"
+                            m.ToolStripButton1.PerformClick()
+                            Dim back = Rows("select * from " & moves & " where bkind = N'مرتجع شراء نقدي'")
+                            Assert.True(back.Count = 1, String.Join(" | ", boxes.Texts))
+                            Assert.Equal({0.0, 1.0}, {Val(CStr(back(0)("a_in"))), Val(CStr(back(0)("a_out")))})
+                        End Sub)
+        Finally
+            bas510 = was(0) : bas513 = was(1) : bas511 = was(2) : bas656 = was(3) : bas657 = was(4) : bas10 = was(5) : repaybox = was(6) : m_rebuy = was(7)
+        End Try
+        Assert.Equal(1.5, Val(CStr(Rows("select * from treetable1 where mnumber = 'G4K1'").Single()(column))))
     End Sub
 
     ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
