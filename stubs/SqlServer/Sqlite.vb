@@ -14,73 +14,73 @@ Friend Class SqliteDb
     <UnmanagedFunctionPointer(CallingConvention.Cdecl)>
     Private Delegate Function NativeCompare(app As IntPtr, length1 As Integer, text1 As IntPtr, length2 As Integer, text2 As IntPtr) As Integer
 
-    Private Const Lib3 As String = "sqlite3"
+    Private Const SqliteLibrary As String = "sqlite3"
     Private Shared ReadOnly Transient As New IntPtr(-1)
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_open_v2(name As Byte(), ByRef db As IntPtr, flags As Integer, vfs As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_open_v2(name As Byte(), ByRef db As IntPtr, flags As Integer, vfs As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_close_v2(db As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_close_v2(db As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_busy_timeout(db As IntPtr, ms As Integer) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_busy_timeout(db As IntPtr, ms As Integer) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_errmsg16(db As IntPtr) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_errmsg16(db As IntPtr) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_changes(db As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_changes(db As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_libversion() As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_libversion() As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_prepare16_v2(db As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> sql As String, bytes As Integer, ByRef stmt As IntPtr, ByRef tail As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_prepare16_v2(db As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> sql As String, bytes As Integer, ByRef stmt As IntPtr, ByRef tail As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_finalize(stmt As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_finalize(stmt As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_step(stmt As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_step(stmt As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_parameter_count(stmt As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_parameter_count(stmt As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_parameter_name(stmt As IntPtr, i As Integer) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_parameter_name(stmt As IntPtr, i As Integer) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_null(stmt As IntPtr, i As Integer) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_null(stmt As IntPtr, i As Integer) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_int64(stmt As IntPtr, i As Integer, v As Long) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_int64(stmt As IntPtr, i As Integer, v As Long) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_double(stmt As IntPtr, i As Integer, v As Double) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_double(stmt As IntPtr, i As Integer, v As Double) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_text16(stmt As IntPtr, i As Integer, <MarshalAs(UnmanagedType.LPWStr)> v As String, bytes As Integer, free As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_text16(stmt As IntPtr, i As Integer, <MarshalAs(UnmanagedType.LPWStr)> v As String, bytes As Integer, free As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_blob(stmt As IntPtr, i As Integer, v As Byte(), bytes As Integer, free As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_bind_blob(stmt As IntPtr, i As Integer, v As Byte(), bytes As Integer, free As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_count(stmt As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_count(stmt As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_name16(stmt As IntPtr, i As Integer) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_name16(stmt As IntPtr, i As Integer) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_decltype16(stmt As IntPtr, i As Integer) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_decltype16(stmt As IntPtr, i As Integer) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_value(stmt As IntPtr, i As Integer) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_column_value(stmt As IntPtr, i As Integer) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_type(v As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_type(v As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_int64(v As IntPtr) As Long
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_int64(v As IntPtr) As Long
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_double(v As IntPtr) As Double
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_double(v As IntPtr) As Double
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_text16(v As IntPtr) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_text16(v As IntPtr) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_bytes16(v As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_bytes16(v As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_blob(v As IntPtr) As IntPtr
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_blob(v As IntPtr) As IntPtr
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_bytes(v As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_value_bytes(v As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_create_function16(db As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> name As String, args As Integer, textRep As Integer, app As IntPtr, f As NativeFunction, [step] As IntPtr, final As IntPtr) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_create_function16(db As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> name As String, args As Integer, textRep As Integer, app As IntPtr, f As NativeFunction, [step] As IntPtr, final As IntPtr) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_create_collation16(db As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> name As String, textRep As Integer, app As IntPtr, f As NativeCompare) As Integer
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Function sqlite3_create_collation16(db As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> name As String, textRep As Integer, app As IntPtr, f As NativeCompare) As Integer
     End Function
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_null(ctx As IntPtr)
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_null(ctx As IntPtr)
     End Sub
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_int64(ctx As IntPtr, v As Long)
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_int64(ctx As IntPtr, v As Long)
     End Sub
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_text16(ctx As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> v As String, bytes As Integer, free As IntPtr)
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_text16(ctx As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> v As String, bytes As Integer, free As IntPtr)
     End Sub
-    <DllImport(Lib3, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_error16(ctx As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> v As String, bytes As Integer)
+    <DllImport(SqliteLibrary, CallingConvention:=CallingConvention.Cdecl)> Private Shared Sub sqlite3_result_error16(ctx As IntPtr, <MarshalAs(UnmanagedType.LPWStr)> v As String, bytes As Integer)
     End Sub
 
     ''' <summary>One statement's outcome: the columns (name, declared type) and rows it gave, or the rows it changed.</summary>
