@@ -42,7 +42,7 @@ End Class
 Partial Friend Class Session
     Public Shared Folder As String
     Public Const Ext As String = ".sqlite"
-    Private Shared ReadOnly Files As New Object
+    Private Shared ReadOnly FileLock As New Object
     Private Shared ReadOnly Generations As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
     Private Shared ReadOnly StatementWords As String() = {"begin", "select", "insert", "update", "delete", "drop", "create", "alter", "exec", "execute", "declare", "set", "use", "backup", "restore", "dbcc"}
     Private Shared ReadOnly StringFunctions As String() = {"quotename", "object_name", "object_schema_name", "ltrim", "rtrim", "replace", "upper", "lower"}
@@ -90,7 +90,7 @@ Partial Friend Class Session
     End Function
 
     Private Shared Function GenerationOf(name As String) As Integer
-        SyncLock Files
+        SyncLock FileLock
             Dim g = 0
             Generations.TryGetValue(name, g)
             Return g
@@ -98,7 +98,7 @@ Partial Friend Class Session
     End Function
 
     Private Shared Sub Changed(name As String)
-        SyncLock Files
+        SyncLock FileLock
             Generations(name) = GenerationOf(name) + 1
         End SyncLock
     End Sub
@@ -162,7 +162,7 @@ Partial Friend Class Session
 
     Private Sub DatabaseStatement(verb As String, t As List(Of Token), vars As Dictionary(Of String, Object))
         Dim name = TextOf(t(If(verb = "dbcc", 3, 2)), vars), eq = t.FindIndex(Function(x) x.Is("="))
-        SyncLock Files
+        SyncLock FileLock
             Dim file = DbFile(name)
             If file Is Nothing AndAlso verb = "drop" Then Throw New SqlError(3701, "Cannot drop the database '" & name & "', because it does not exist or you do not have permission.")
             If file Is Nothing AndAlso verb <> "create" AndAlso verb <> "restore" Then Throw New SqlError(911, "Database '" & name & "' does not exist. Make sure that the name is entered correctly.")
@@ -517,7 +517,7 @@ Partial Friend Class Session
     ''' <summary>T-SQL tokens as SQLite text: dbo. and database prefixes dropped, TOP n as LIMIT n, varchar(MAX) as
     ''' varchar, + between strings as ||, @@version as a string; sysdatabases is filled from the database files.</summary>
     Private Function Rewrite(t As List(Of Token), vars As Dictionary(Of String, Object)) As String
-        Dim o As New List(Of String), limits As New Dictionary(Of Integer, String), calls As New Stack(Of String)
+        Dim output As New List(Of String), limits As New Dictionary(Of Integer, String), calls As New Stack(Of String)
         Dim depth = 0, closed = "", prev As Token = Nothing, i = 0
         While i < t.Count
             Dim k = t(i), nx = If(i + 1 < t.Count, t(i + 1), New Token("o"c, ""))
@@ -538,7 +538,7 @@ Partial Friend Class Session
                 calls.Push(If(prev IsNot Nothing AndAlso prev.Kind = "w"c, prev.Text.ToLowerInvariant(), ""))
                 depth += 1
             ElseIf k.Is(")") AndAlso calls.Count > 0 Then
-                If limits.ContainsKey(depth) Then o.Add("LIMIT " & limits(depth))
+                If limits.ContainsKey(depth) Then output.Add("LIMIT " & limits(depth))
                 limits.Remove(depth)
                 depth -= 1
                 closed = calls.Pop()
@@ -549,12 +549,12 @@ Partial Friend Class Session
             ElseIf k.Kind <> "s"c AndAlso k.Text.Equals("sysdatabases", StringComparison.OrdinalIgnoreCase) Then
                 ListDatabases()
             End If
-            o.Add(s)
+            output.Add(s)
             prev = k
             i += 1
         End While
-        If limits.ContainsKey(0) Then o.Add("LIMIT " & limits(0))
-        Return String.Join(" ", o)
+        If limits.ContainsKey(0) Then output.Add("LIMIT " & limits(0))
+        Return String.Join(" ", output)
     End Function
 
     ''' <summary>Whether the operand next to a + is a string: a literal, a string variable, or a string function.</summary>
