@@ -119,8 +119,8 @@ Partial Friend Class Session
     End Sub
 
     ''' <summary>LOGIN7: the SSPI token and password are not checked; the database must exist.</summary>
-    Private Sub Login(d As Byte())
-        Dim db = Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, 68), BitConverter.ToUInt16(d, 70) * 2)
+    Private Sub Login(data As Byte())
+        Dim db = Encoding.Unicode.GetString(data, BitConverter.ToUInt16(data, 68), BitConverter.ToUInt16(data, 70) * 2)
         If db = "" Then db = "master"
         Try
             UseDatabase(db)
@@ -139,7 +139,7 @@ Partial Friend Class Session
         W.Write(New Byte() {1, &H74, 0, 0, 4})
         BVarChar(ServerName)
         W.Write(New Byte() {12, 0, 7, &HD0})
-        Dim size = Math.Max(512, Math.Min(32767, BitConverter.ToInt32(d, 8)))
+        Dim size = Math.Max(512, Math.Min(32767, BitConverter.ToInt32(data, 8)))
         EnvChange(4, size.ToString(), PacketSize.ToString())
         Done(&HFD, 0, 0, 0)
         Flush()
@@ -147,9 +147,9 @@ Partial Friend Class Session
     End Sub
 
     ''' <summary>An RPC call; SqlClient sends commands with parameters as sp_executesql (@stmt, @params, values).</summary>
-    Private Sub Rpc(d As Byte())
-        Dim r As New BinaryReader(New MemoryStream(d))
-        r.BaseStream.Position = BitConverter.ToInt32(d, 0)
+    Private Sub Rpc(data As Byte())
+        Dim r As New BinaryReader(New MemoryStream(data))
+        r.BaseStream.Position = BitConverter.ToInt32(data, 0)
         Dim nameLen = r.ReadUInt16()
         Dim proc = If(nameLen = &HFFFF, "#" & r.ReadUInt16(), Encoding.Unicode.GetString(r.ReadBytes(nameLen * 2)))
         r.ReadUInt16()
@@ -160,7 +160,7 @@ Partial Friend Class Session
                 Throw New SqlError(2812, "Could not find stored procedure '" & proc & "'.")
             End If
             Dim sql = "", vars = NewVars(), index = 0
-            While r.BaseStream.Position < d.Length
+            While r.BaseStream.Position < data.Length
                 Dim name = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
                 r.ReadByte()
                 Dim v = ReadValue(r)
@@ -240,16 +240,16 @@ Partial Friend Class Session
     End Function
 
     ''' <summary>Transaction manager request: begin, commit or roll back on the session's SQLite file.</summary>
-    Private Sub TransactionRequest(d As Byte())
+    Private Sub TransactionRequest(data As Byte())
         Try
-            Select Case BitConverter.ToUInt16(d, BitConverter.ToInt32(d, 0))
+            Select Case BitConverter.ToUInt16(data, BitConverter.ToInt32(data, 0))
                 Case 5
                     Db.Execute("BEGIN")
                     InTran = True
                     TranId += 1
                     EnvBytes(8, BitConverter.GetBytes(TranId), {})
                 Case 7, 8
-                    Dim commit = BitConverter.ToUInt16(d, BitConverter.ToInt32(d, 0)) = 7
+                    Dim commit = BitConverter.ToUInt16(data, BitConverter.ToInt32(data, 0)) = 7
                     If InTran Then Db.Execute(If(commit, "COMMIT", "ROLLBACK"))
                     InTran = False
                     EnvBytes(If(commit, 9, 10), {}, BitConverter.GetBytes(TranId))
