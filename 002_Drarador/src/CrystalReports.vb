@@ -1,5 +1,5 @@
 ' The program's Crystal report classes, as Form18 (one per bond_kind) and CachedCrystalReport68 create them.
-' Their layouts (.rpt) are not rebuilt: each class names the work tables its layout reads, which are the
+' Their layouts (.rpt) are not among the sources: each class names the work tables its layout reads, which are the
 ' tables its caller fills before opening Form18 (and Form18_Closing empties). A class whose kind no form
 ' sets names the table its kind is called after, or none where no table is known.
 Imports CrystalDecisions.CrystalReports.Engine

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class Form30
     Inherits System.Windows.Forms.Form
 
-    ' Page 2 (invoice templates, taa02 = "فاتورة") of the layout designer, written after page 1's
+    ' Page 2 (invoice templates, taa02 = "فاتورة") of the layout designer, built like page 1's
     ' saave, updatee and lode_t (vouchers, "سند"). Columns follow the invoice print routines
     ' (Form103.31, Form263.31, Form167.21/23): taa06 to taa748 in blocks of a show flag, the
     ' text (title and notes only), width, height, y and x (table columns: width and x), font name,
@@ -3642,8 +3642,8 @@ Partial Public Class Form30
 
     ''' <summary>
     ''' Clears (t1 = "0") the default-template flag taa164 of the drarador014 row whose serial is
-    ''' t2, before saave/saave1 and updatee/updatee1 store a new default. Without it the calls
-    ''' reached Module3's update_record1, which writes other columns.
+    ''' t2, before saave/saave1 and updatee/updatee1 store a new default. It hides Module3's
+    ''' update_record1, which writes other columns.
     ''' </summary>
     Sub update_record1(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String)
         Try

@@ -253,7 +253,7 @@ Partial Public Class Form90
 
     ''' <summary>
     ''' The ten-value insert mklfa uses for a new cost centre, as in Form14; the six-value one in
-    ''' Form90.5 stays for its own callers.
+    ''' Form90.5 serves its own callers.
     ''' </summary>
     Public Sub insert_record101(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String)
 

@@ -102,8 +102,8 @@ Partial Public Class Form96
     End Sub
 
     ''' <summary>
-    ''' The old context menu of the grid opens the document of the clicked row, as
-    ''' ToolStripMenuItem3 does.
+    ''' MenuItem1 of ContextMenu1 opens the document of the clicked row, as ToolStripMenuItem3 of
+    ''' the grid's ContextMenuStrip1 does.
     ''' </summary>
     Private Sub MenuItem1_Click(sender As Object, e As EventArgs) Handles MenuItem1.Click
         ToolStripMenuItem3_Click(sender, e)
