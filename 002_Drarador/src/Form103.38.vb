@@ -456,7 +456,7 @@ Partial Public Class Form103
 
     Public Delegate Sub RecordSelectedEventHandler(form_id As String, data_row_view As DataRowView)
 
-    ' ---- Handlers and routines this invoice lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling invoice named in each summary. ----
 
     Dim query22 As String
     Dim decValue As Integer = 0

@@ -163,7 +163,7 @@ Partial Public Class Form115
         End Try
     End Sub
 
-    ' ---- Handlers and routines this invoice lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling invoice named in each summary. ----
 
     ''' <summary>
     ''' Sets the screen up as Form241's setup does for purchase returns: title, search mode, the

@@ -451,7 +451,7 @@ Partial Public Class Form117
 
     End Sub
 
-    ' ---- Handlers and routines this form lacked; its sibling Form218 lacks the same posting routines. ----
+    ' ---- Handlers and routines as in the sibling named in each summary; Form218 holds the same posting routines. ----
 
     ' The fields of the posting routines below, as Form218 declares them.
     Dim data_set69 As New DataSet

@@ -143,7 +143,7 @@ Partial Public Class Form143
 
     Public Delegate Sub RecordSelectedEventHandler(ByVal form_id As String, ByVal data_row_view As DataRowView)
 
-    ' ---- Handlers and routines this order lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling named in each summary. ----
 
     ''' <summary>
     ''' Cancels the item search panel: the current line's item is cleared and the panel closed,

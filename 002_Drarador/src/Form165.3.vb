@@ -307,7 +307,7 @@ Partial Public Class Form165
         End Try
     End Sub
 
-    ' ---- Routines this report lacked; Form189, the detailed sales journal, holds the print ones. ----
+    ' ---- Routines of this report; the print ones are as in Form189, the detailed sales journal. ----
 
     Dim cr12, cr14 As Integer
 

@@ -247,7 +247,7 @@ Partial Public Class Form167
 
     Public Delegate Sub RecordSelectedEventHandler(ByVal form_id As String, ByVal data_row_view As DataRowView)
 
-    ' ---- Handlers and routines this quotation lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling named in each summary. ----
 
     Dim dec_per As Integer
 

@@ -283,7 +283,7 @@ Partial Public Class Form176
         End Try
     End Sub
 
-    ' ---- Handlers and routines this invoice lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling invoice named in each summary. ----
 
     ''' <summary>
     ''' A change of the invoice discount recomputes the net amounts, as the TextBox18 and Label22
@@ -1575,7 +1575,7 @@ Partial Public Class Form176
     ''' Readies the rows of the invoice about to be read (bill3, bnumber dd) for Process3_Exited,
     ''' which reads their columns straight into the screen: a column left empty (NULL) by a row
     ''' written before the column was added (tahdith205 adds bill71 to bill157) gets "" as text or 0
-    ''' as a number. Written (no sibling holds it): nothing else shows its job.
+    ''' as a number.
     ''' </summary>
     Sub update_bill3()
         Try

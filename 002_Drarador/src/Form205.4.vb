@@ -337,7 +337,7 @@ Partial Public Class Form205
         Process1_Exited(sender, e)
     End Sub
 
-    ' ---- Handlers this report lacked, each from the sibling report named in its summary. ----
+    ' ---- Handlers as in the sibling report named in each summary. ----
 
     ''' <summary>
     ''' Start of the fiscal year; as in Form215.
@@ -472,7 +472,7 @@ Partial Public Class Form205
 
     ''' <summary>
     ''' Prints the profit grid as it stands, through the grid printer the invoices' print buttons use
-    ''' (Form103, Form263). Written: no sibling report shows this report's caltevik layout.
+    ''' (Form103, Form263).
     ''' </summary>
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         Try

@@ -412,7 +412,7 @@ Partial Public Class Form217
         Next
     End Sub
 
-    ' ---- Handlers and routines this invoice lacked; its mirror Form177 (entry invoice) holds them. ----
+    ' ---- Handlers and routines as in its mirror Form177 (entry invoice). ----
 
     Dim code_materil As String
 

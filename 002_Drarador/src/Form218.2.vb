@@ -250,7 +250,7 @@ Partial Public Class Form218
         End Try
     End Sub
 
-    ' ---- Handlers and routines this form lacked; its sibling Form117 lacks the same posting routines. ----
+    ' ---- Handlers and routines as in the sibling named in each summary; Form117 holds the same posting routines. ----
 
     ''' <summary>
     ''' Lists every account in ListBox2 to pick the client from, as the invoices' Label1 does.

@@ -392,7 +392,7 @@ Partial Public Class Form231
         End Try
     End Sub
 
-    ' ---- Handlers and routines this directory lacked; it is a copy of Form62, which holds them. ----
+    ' ---- Handlers and routines as in Form62, of which this directory is a copy. ----
 
     ''' <summary>
     ''' As in Form62.

@@ -456,7 +456,7 @@ Partial Public Class Form263
 
     End Sub
 
-    ' ---- Handlers and routines this invoice lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling invoice named in each summary. ----
 
     ' The fields of the price and payment routines below, as form253 declares them.
     Dim scub_exist As Integer

@@ -480,7 +480,7 @@ Partial Public Class form253
         End Try
     End Sub
 
-    ' ---- Handlers and routines this invoice lacked, each from the sibling named in its summary. ----
+    ' ---- Handlers and routines as in the sibling invoice named in each summary. ----
 
     ''' <summary>
     ''' The screen is set up by Process5_Exited (title, accounts, a new invoice), which Load calls
