@@ -15,7 +15,7 @@ Partial Public Class Form67
     Inherits System.Windows.Forms.Form
 
     Private Sub Process2_Exited(sender As Object, e As System.EventArgs) Handles Process2.Exited
-        Dim saved67 As Boolean = False
+        Dim saved_n As Boolean = False
         Try
             ' When demo1 is 1, c_dem("bill2") runs first. If tajw is then "d", GroupBox23 is shown
             ' and Label34, Label36 and both menu items are disabled. The method then returns
@@ -276,7 +276,7 @@ Partial Public Class Form67
                 ' from Label30 instead of the clock.
                 Saave()
                 Stattt = "S"
-                saved67 = True
+                saved_n = True
 
 
                 ' With bas238 "1" the invoice prints straight to the configured printer. Otherwise
@@ -1077,7 +1077,7 @@ Partial Public Class Form67
                 ' bas137 "1" hands over to Label35_Click. Otherwise boi becomes "o" and old_orderz
                 ' takes orderz, so the next save of this invoice goes to Updatee instead of adding
                 ' it again.
-                saved67 = False
+                saved_n = False
                 If bas137 = "1" Then
                     Label35_Click(sender, e)
                 Else
@@ -1109,7 +1109,7 @@ Partial Public Class Form67
             ' Every exception lands here and shows its message. Steps already done stay done,
             ' including Saave and any print jobs already sent; a new invoice Saave has stored is
             ' kept as saved, so the next save edits it instead of adding it again.
-            If saved67 And boi = "n" Then
+            If saved_n And boi = "n" Then
                 boi = "o"
                 old_orderz = orderz
                 Label34.Enabled = True
