@@ -25,7 +25,6 @@ Partial Public Class Form8
 
 
             Dim Ax As System.Windows.Forms.WebBrowser
-            Dim Bx As System.Windows.Forms.WebBrowser
             Dim str1 As String
             Dim str2 As String
             Dim str4 As String
