@@ -37,7 +37,7 @@ Partial Public Class Form12
                 End If
             Next
         Catch ex As Exception
-            MsgBox(ex.Message, 48 + 0, "DorroRio - A3010")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A3010")
         End Try
     End Sub
 End Class

@@ -195,7 +195,7 @@ Partial Public Class Form37
                 ComboBox3.Text = bas61
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "DorroRio - A2489")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2489")
         End Try
     End Sub
 
@@ -308,7 +308,7 @@ Partial Public Class Form37
                 ToolStripComboBox3.Items.Add(ds.Tables(0).Rows(ii)("ename"))
             Next
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "DorroRio - A2491")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2491")
         End Try
     End Sub
 End Class

@@ -2119,7 +2119,7 @@ Partial Public Class Form67
                 ComboBox3.Text = bas61
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "DorroRio - A2489")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2489")
         End Try
     End Sub
 
@@ -2197,7 +2197,7 @@ Partial Public Class Form67
                 ToolStripComboBox3.Items.Add(ds.Tables(0).Rows(ii)("ename"))
             Next
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "DorroRio - A2491")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2491")
         End Try
     End Sub
 End Class

@@ -169,7 +169,7 @@ Partial Public Class Form8
                 TextBox2.Text = "دفعة " & data_row5.Item("aname")
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "DorroRio - A2481")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2481")
         End Try
     End Sub
 
