@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 Partial Public Class Form263
 
-    ' The form-level fields its code uses and no piece declared, typed as its twin form253 and the
-    ' invoice forms beside it (Form176 first, then Form177, Form130, Form167, Form103, Form37) declare them.
+    ' Form-level fields that the code of Form263 uses, typed as its twin form253 and the invoice
+    ' forms beside it (Form176 first, then Form177, Form130, Form167, Form103, Form37) declare them.
     Private m_FormId As String
     Private m_FromClause As String
     Private m_ConnectString As String
