@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
-' Sweep of the start, company files, users and options notes (G1): the jobs mended, each driven from Form1.
+' The new database panel's currency boxes and the users and permissions screen, each driven from Form1.
 <Collection("program")>
-Public Class SweepStartOptionsTests
+Public Class NewDatabaseAndUsersTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)

@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
-' Jobs of the accounts and vouchers screens mended in the sweep of the tried-notes, each driven from Form1's menus.
+' The journal voucher, the day book and the branches directory, each driven from Form1's menus.
 <Collection("program")>
-Public Class SweepAccountsVouchersTests
+Public Class JournalAndBranchesTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)

@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
-' Sweep of the sales and items screens: jobs mended after trying them by hand.
+' The items directory's search, the sales invoice and the restaurant's point of sale, each driven from Form1's menus.
 <Collection("program")>
-Public Class SweepSalesItemsTests
+Public Class SalesAndItemsTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)

@@ -1,11 +1,11 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Sweep of the real-estate, maintenance and CRM screens: the membership points lookup, the SMS templates, the
-' maintenance contract search, the support dashboard and the sale contract's Hijri date, each driven from Form1 as a
-' user does.
+' The real-estate, maintenance and CRM screens: the membership points lookup, the SMS templates, the maintenance
+' contract search, the support dashboard, the sale contract's Hijri date and the cheque layout card, each driven from
+' Form1 as a user does.
 <Collection("program")>
-Public Class SweepRealEstateCrmTests
+Public Class CrmAndContractsTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)

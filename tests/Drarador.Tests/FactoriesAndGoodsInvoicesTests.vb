@@ -1,9 +1,9 @@
 Imports System.Data.SqlClient
 
-' Leftovers of the tried-notes of the stock, manufacturing and report screens, each driven through its screen from
-' Form1's menus.
+' The factories definition, the operating orders table, the opening goods invoice and the goods-in invoice, each
+' driven through its screen from Form1's menus.
 <Collection("program")>
-Public Class SweepStockReportsTests
+Public Class FactoriesAndGoodsInvoicesTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)
