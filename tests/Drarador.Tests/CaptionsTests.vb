@@ -8,8 +8,8 @@ Public Class CaptionsTests
         Me.program = program
     End Sub
 
-    ' Texts that the first commit's own designers give (they stay).
-    Private Shared ReadOnly FirstCommitTexts As String() = {
+    ' Controls whose own name the program's designers give as their text (they stay).
+    Private Shared ReadOnly NamesShownByDesign As String() = {
         "Form168.Button1", "Form186.Button1", "Form24.Button3", "Form24.Button4", "Form247.Label110", "Form25.Button1",
         "Form25.Button2", "Form38.Button1", "Form38.Button2", "Form88.Button1"}
 
@@ -63,7 +63,7 @@ Public Class CaptionsTests
                 Next
             Next
         End Using
-        named = named.Except(FirstCommitTexts).ToList()
+        named = named.Except(NamesShownByDesign).ToList()
         Assert.True(named.Count = 0, "texts that are the control's name: " & String.Join(", ", named))
     End Sub
 

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Right-click menus that the rebuilt layout set on no control: the screen's grid opens its menu again.
+' Right-click menus joined to the screens' grids: each grid opens its menu.
 <Collection("program")>
 Public Class ContextMenusTests
     Private ReadOnly program As ProgramFixture

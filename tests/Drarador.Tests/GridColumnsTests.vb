@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' The item search grids whose layout was written since take their columns where the code writes and reads
+' The item search grids take their columns where the code writes and reads
 ' them (the tick at index 0, the item code at 1, then by name).
 <Collection("program")>
 Public Class GridColumnsTests

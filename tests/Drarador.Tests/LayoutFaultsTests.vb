@@ -1,4 +1,4 @@
-' Layouts written since the first commit. The price levels of the sales invoice (Form103) stand in the
+' Screen layouts and what their controls do. The price levels of the sales invoice (Form103) stand in the
 ' grid's menu, not in the print button, whose every item prints with the item's text.
 <Collection("program")>
 Public Class LayoutFaultsTests

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-' Screens whose layout was written since. Their designers now call InitializeComponent (Form57, Form168),
+' Screen layouts: their designers call InitializeComponent (Form57, Form168),
 ' put the grid columns where the code reads them (Form120, Form103, Form251, Form115), join the handlers to their
 ' controls (Form39) and check the day book's start option (Form116). Each job is driven from Form1's menus.
 <Collection("program")>
