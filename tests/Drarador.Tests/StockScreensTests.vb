@@ -1,9 +1,9 @@
 Imports System.Data.SqlClient
 
-' Faults left in the purchase return (Form241), the store priorities (Form82) and the groups
+' The purchase return (Form241), the store priorities (Form82) and the groups
 ' (Form48), each driven through its screen from Form1's menus.
 <Collection("program")>
-Public Class StockLeftoverTests
+Public Class StockScreensTests
     Private ReadOnly program As ProgramFixture
 
     Public Sub New(program As ProgramFixture)
