@@ -21,7 +21,6 @@ Partial Module Module3
         Catch ex As Exception
             ' Errors from create table, such as a table of that name already existing, are dropped
             ' here without notice, so the caller cannot tell whether the table was made.
-            oCmd.Connection.Close()
         Finally
             oCmd.Connection.Close()
         End Try
@@ -39,7 +38,6 @@ Partial Module Module3
             dlt.CommandText = "create table " + table_name + "(serial int not null Identity (1,1) primary key,bnumber varchar (30) not null,acount varchar (100) not null,material varchar (100) not null,amo1 decimal (18,8),ppu1 decimal (18,8),sum1 decimal (18,8),amo2 decimal (18,8),ppu2 decimal (18,8),sum2 decimal (18,8),amo3 decimal (18,8),ppu3 decimal (18,8),sum3 decimal (18,8),amo4 decimal (18,8),ppu4 decimal (18,8),sum4 decimal (18,8),amo5 decimal (18,8),ppu5 decimal (18,8),sum5 decimal (18,8),amo6 decimal (18,8),ppu6 decimal (18,8),sum6 decimal (18,8),kind int,a_out decimal (18,8) not null,a_in decimal (18,8) not null,ppu  decimal (18,8) not null ,s_house varchar (50) not null,discount decimal (18,8) not null ,c_amount decimal (18,8) not null,bdate varchar (10) not null,payway varchar (5) not null,bkind varchar (15) not null,price  decimal (18,8) not null ,mmed  decimal (18,8) not null ,declaration varchar (300),scubnum varchar (20),fdiscount decimal (18,8) not null ,diskind int not null,msum decimal (18,8) not null ,profit decimal (18,8) not null ,transport decimal (18,8) not null ,place varchar (50),amo decimal (18,8) ,unite varchar (15),bname varchar (50),brank int,perprof varchar (20),gprof varchar (20),lpay varchar (20),lsel varchar (20),aco_bal varchar (20),opp_aco varchar (100),carde varchar(MAX),agent varchar (100),m_center varchar (100),m_discount varchar (100),m_tran varchar (100),v_end varchar (10),orderz int,bill1 varchar (200),bill2 varchar (200),bill3 varchar (200),bill4 varchar (200),bill5 varchar (200),bill6 varchar (200),bill7 varchar (200),bill8 varchar (200),bill9 varchar (200),bill10 varchar (200),bill11 varchar (200),bill12 varchar (200),bill13 varchar (200),bill14 varchar (200),bill15 varchar (200),bill16 varchar (200),bill17 varchar (200),bill18 varchar (200),bill19 varchar (200),bill20 varchar (200))"
             dlt.ExecuteNonQuery()
         Catch ex As Exception
-            oCmd.Connection.Close()
         Finally
             oCmd.Connection.Close()
         End Try
@@ -58,7 +56,6 @@ Partial Module Module3
             dlt.CommandText = "create table " + table_name + "(serial int not null Identity (1,1) primary key,bnumber varchar (30) not null,acount varchar (100) not null,material varchar (100) not null,amo1 decimal (18,8),ppu1 decimal (18,8),sum1 decimal (18,8),amo2 decimal (18,8),ppu2 decimal (18,8),sum2 decimal (18,8),amo3 decimal (18,8),ppu3 decimal (18,8),sum3 decimal (18,8),amo4 decimal (18,8),ppu4 decimal (18,8),sum4 decimal (18,8),amo5 decimal (18,8),ppu5 decimal (18,8),sum5 decimal (18,8),amo6 decimal (18,8),ppu6 decimal (18,8),sum6 decimal (18,8),kind int,a_out decimal (18,8) not null,a_in decimal (18,8) not null,ppu  decimal (18,8) not null ,s_house varchar (50) not null,discount decimal (18,8) not null ,c_amount decimal (18,8) not null,bdate varchar (10) not null,payway varchar (5) not null,bkind varchar (15) not null,price  decimal (18,8) not null ,mmed  decimal (18,8) not null ,declaration varchar (300),scubnum varchar (20),fdiscount decimal (18,8) not null ,diskind int not null,msum decimal (18,8) not null ,profit decimal (18,8) not null ,transport decimal (18,8) not null ,place varchar (50),amo decimal (18,8) ,unite varchar (15),bname varchar (50),brank int,perprof varchar (20),gprof varchar (20),lpay varchar (20),lsel varchar (20),aco_bal varchar (20),opp_aco varchar (100),carde varchar(MAX),agent varchar (100),m_center varchar (100),m_discount varchar (100),m_tran varchar (100),v_end varchar (10),orderz int,bill1 varchar (200),bill2 varchar (200),bill3 varchar (200),bill4 varchar (200),bill5 varchar (200),bill6 varchar (200),bill7 varchar (200),bill8 varchar (200),bill9 varchar (200),bill10 varchar (200),bill11 varchar (200),bill12 varchar (200),bill13 varchar (200),bill14 varchar (200),bill15 varchar (200),bill16 varchar (200),bill17 varchar (200),bill18 varchar (200),bill19 varchar (200),bill20 varchar (200))"
             dlt.ExecuteNonQuery()
         Catch ex As Exception
-            oCmd.Connection.Close()
         Finally
             oCmd.Connection.Close()
         End Try
@@ -76,7 +73,6 @@ Partial Module Module3
             dlt.CommandText = "create table " + table_name + "(serial int not null Identity (1,1) primary key,cname varchar (50),csymbol varchar (50) ,cnumber int, unite varchar (50) , unitet varchar (50))"
             dlt.ExecuteNonQuery()
         Catch ex As Exception
-            oCmd.Connection.Close()
         Finally
             oCmd.Connection.Close()
         End Try
