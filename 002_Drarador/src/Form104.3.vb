@@ -494,19 +494,19 @@ Partial Public Class Form104
                         ElseIf xxx = 7 Then
                             If cuti = 0 Then
                                 If xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
-                                    new_id1 = xx5 & xx4 & xx3 & xx2 & Chr(AscW(xx1) + 1) & "0"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & xx6 & xx5 & xx4 & xx3 & xx2 & Chr(AscW(xx1) + 1) & "0"
                                 ElseIf xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
-                                    new_id1 = xx5 & xx4 & xx3 & Chr(AscW(xx2) + 1) & "00"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & xx6 & xx5 & xx4 & xx3 & Chr(AscW(xx2) + 1) & "00"
                                 ElseIf xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = xx5 & xx4 & Chr(AscW(xx3) + 1) & "000"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & xx6 & xx5 & xx4 & Chr(AscW(xx3) + 1) & "000"
                                 ElseIf xx6 < 9 And xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = xx5 & Chr(AscW(xx4) + 1) & "0000"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & xx6 & xx5 & Chr(AscW(xx4) + 1) & "0000"
                                 ElseIf xx6 < 9 And xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = Chr(AscW(xx5) + 1) & "00000"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & xx6 & Chr(AscW(xx5) + 1) & "00000"
                                 ElseIf xx6 < 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = Chr(AscW(xx6) + 1) & "000000"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & Chr(AscW(xx6) + 1) & "000000"
                                 ElseIf xx6 = 9 And xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = "10000000"
+                                    new_id1 = lnumbr.Substring(0, lnumbr.Length - 7) & "10000000"
                                 End If
                             ElseIf cuti = 1 Then
                                 Dim new_fn As String

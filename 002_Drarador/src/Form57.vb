@@ -85,6 +85,9 @@ Partial Public Class Form57
                     End If
                 End If
             Else
+                ' A user held to account codes finds only the files of the codes that Form57_Load lists for him.
+                Dim codes() As String = {acc_code, acc_code1, acc_code2, acc_code3, acc_code4, acc_code5, acc_code6, acc_code7, acc_code8, acc_code9, acc_code10, acc_code11, acc_code12, acc_code13}
+                If tarkhname <> "Master" And tarkhname <> "سامي خليل" And Not codes.Take(If(c_code >= 1 And c_code <= 14, c_code, 1)).Contains(TextBox1.Text.Trim) Then Exit Sub
                 strSQL10 = "Select * from data_base where dba10 = @dba10 order by dname"
             End If
 

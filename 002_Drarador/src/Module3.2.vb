@@ -13,7 +13,7 @@ Imports Microsoft.VisualBasic.FileIO
 Imports Microsoft.Reporting.WinForms
 
 Partial Module Module3
-    Private Sub add_parameters(ByVal cmd As SqlClient.SqlCommand, ByVal ParamArray values() As String)
+    Public Sub add_parameters(ByVal cmd As SqlClient.SqlCommand, ByVal ParamArray values() As String)
         For n As Integer = 0 To values.Length - 1
             cmd.Parameters.AddWithValue("@p" & (n + 1), If(values(n), ""))
         Next

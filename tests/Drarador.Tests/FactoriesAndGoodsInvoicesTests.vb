@@ -98,7 +98,8 @@ Public Class FactoriesAndGoodsInvoicesTests
     ' Invoices > goods-in invoice (Form177), its code and name columns shown, opens to a new invoice and saves its line
     ' for a user whose input-language, save-message and print-after-save options are still unset, as a new company's
     ' are (Load and the save compared them as numbers: A4179 and A2542 'Conversion from string ""', before the new
-    ' invoice was set up and before anything was written).
+    ' invoice was set up and before anything was written); its note, typed with an apostrophe, is saved with the line
+    ' (the line's insert had it spliced into its text and failed).
     <Fact>
     Public Sub AGoodsInInvoiceIsSavedWithItsOptionsUnset()
         Dim f = program.MainForm()
@@ -132,11 +133,13 @@ Public Class FactoriesAndGoodsInvoicesTests
                             g.TextBox2.Text = account
                             Edit(g.DataGridView1, "Column1", "S4G1")
                             Edit(g.DataGridView1, "Column3", "2")
+                            g.TextBox3.Text = "S4 O'Neil"
                             boxes.Texts.Clear()
                             g.ToolStripButton2.PerformClick()
                             Application.DoEvents()
                             Assert.DoesNotContain(boxes.Texts, Function(t) t.Contains("Conversion"))
                             Assert.True(Rows("select * from drarador37").Count > before, String.Join(" | ", boxes.Texts))
+                            Assert.Contains("S4 O'Neil", Rows("select * from drarador37").Last().ItemArray.Select(Function(v) CStr(v & "")))
                         End Sub)
         Finally
             bas540 = saved(0) : bas549 = saved(1) : bas656 = saved(2) : bas657 = saved(3) : bas511 = saved(4) : bas510 = shown(0) : bas513 = shown(1)

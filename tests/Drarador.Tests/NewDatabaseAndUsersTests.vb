@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 
-' The new database panel's currency boxes and the users and permissions screen, each driven from Form1.
+' The new database panel's currency boxes, the users and permissions screen and the file import's file list, each driven
+' from Form1.
 <Collection("program")>
 Public Class NewDatabaseAndUsersTests
     Private ReadOnly program As ProgramFixture
@@ -56,6 +57,31 @@ Public Class NewDatabaseAndUsersTests
         End Using
         Assert.Empty(Rows("select * from user_gaid where uname = 'SwDeleted'"))
         Assert.Empty(Rows("select * from basics2 where uname = 'SwDeleted'"))
+    End Sub
+
+    ' File import (Form57): another customer's code typed into the search box (TextBox1) lists none of that customer's
+    ' files for a user held to his own codes, as the list on opening shows none (the search listed every file of the code).
+    <Fact>
+    Public Sub TheImportSearchListsNoFileOfAnotherCustomersCode()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using c As New SqlConnection(CSDD), add As New SqlCommand("insert into data_base (dname, comp, dba10) values ('zz57file', 'ZZ57 company', 'ZZ5701')", c)
+            c.Open() : add.ExecuteNonQuery()
+        End Using
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem125")
+                Application.DoEvents()
+                Dim import = Application.OpenForms.OfType(Of Form57)().Single()
+                import.TextBox1.Text = "ZZ5701"
+                Assert.Equal(0, import.ListView1.Items.Count)
+            Finally
+                ProgramFixture.CloseOpened(before)
+                Using c As New SqlConnection(CSDD), remove As New SqlCommand("delete from data_base where dba10 = 'ZZ5701'", c)
+                    c.Open() : remove.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
     End Sub
 
     Private Shared Function Rows(sql As String) As List(Of DataRow)

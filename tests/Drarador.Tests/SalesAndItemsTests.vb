@@ -48,6 +48,21 @@ Public Class SalesAndItemsTests
                     End Sub)
     End Sub
 
+    ' Directories > items directory (Form62), item page: the next-code button (Button15) with no group after a code of
+    ' seven digits ending in 9 keeps the code's first digit (the item card's new_id, Form104, gave 200110 for 1200109).
+    <Fact>
+    Public Sub TheNextCodeAfterASevenDigitCodeKeepsItsFirstDigit()
+        WithScreens(Sub(boxes)
+                        Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202")), Form62)
+                        d.TabControl1.SelectedTab = d.TabPage3
+                        Application.DoEvents()
+                        d.ToolStripButton6.PerformClick()
+                        d.TextBox16.Text = "" : d.TextBox19.Text = "1200109"
+                        d.Button15.PerformClick()
+                        Assert.Equal("1200110", d.TextBox19.Text)
+                    End Sub)
+    End Sub
+
     ' Invoices > sales invoice (Form263): an invoice saved, brought back by its number, edited and saved again, then
     ' deleted, shows no message but its question and its deletion notice (A4493 'no such table' came for the goods
     ' delivery account and the invoice's bill9 account when they are left empty).

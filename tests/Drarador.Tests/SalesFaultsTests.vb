@@ -303,6 +303,23 @@ Public Class SalesFaultsTests
         Assert.Equal(Math.Round(30 / 1.15, 2), Math.Round(Val(Ctl(Of Label)(inv, "Label22").Text), 2))
     End Sub
 
+    ' A cost centre typed with an apostrophe into Form251's box (ComboBox19, in the Arabic layout) is added to the cost
+    ' centres as typed when the invoice is saved (Mklfa's insert had the name spliced into its text and failed).
+    <Fact>
+    Public Sub ACostCentreWithAnApostropheIsAddedByForm251sSave()
+        Dim was = close_lan
+        close_lan = "1"
+        Try
+            Dim inv = Invoice("1", True)
+            Line(inv, "B34S", "1")
+            Ctl(Of ComboBox)(inv, "ComboBox19").Text = "B34 O'Neil"
+            Save(inv)
+        Finally
+            close_lan = was
+        End Try
+        Assert.True(Rows("select * from mklfa where mklfa2 = @p0", "B34 O'Neil").Count = 1, String.Join(" // ", boxes.Texts))
+    End Sub
+
     ' A sales invoice's (Form263) line typed after a blank row counts in the total (Label22), as the line before it:
     ' three pieces at 10.
     <Fact>
