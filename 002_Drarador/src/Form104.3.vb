@@ -488,7 +488,7 @@ Partial Public Class Form104
                                 ElseIf xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = new_fn & Chr(AscW(xx4) + 1) & "0000"
                                 ElseIf xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & "1000000"
+                                    new_id1 = new_fn & "100000"
                                 End If
                             End If
                         ElseIf xxx = 7 Then
@@ -554,23 +554,23 @@ Partial Public Class Form104
                                 ElseIf xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
                                     new_id1 = new_fn & Chr(AscW(xx4) + 1) & "0000"
                                 ElseIf xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & "1000000"
+                                    new_id1 = new_fn & "100000"
                                 End If
-                            ElseIf cuti = 5 Then
+                            ElseIf cuti = 6 Then
                                 Dim new_fn As String
                                 new_fn = lnumbr.Substring(0, lnumbr.Length - cuti)
                                 If xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 < 9 Then
-                                    new_id1 = new_fn & xx4 & xx3 & xx2 & Chr(AscW(xx1) + 1) & "0"
+                                    new_id1 = new_fn & xx5 & xx4 & xx3 & xx2 & Chr(AscW(xx1) + 1) & "0"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 < 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & xx4 & xx3 & Chr(AscW(xx2) + 1) & "00"
+                                    new_id1 = new_fn & xx5 & xx4 & xx3 & Chr(AscW(xx2) + 1) & "00"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 < 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & xx4 & Chr(AscW(xx3) + 1) & "000"
+                                    new_id1 = new_fn & xx5 & xx4 & Chr(AscW(xx3) + 1) & "000"
                                 ElseIf xx5 < 9 And xx4 < 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & Chr(AscW(xx4) + 1) & "0000"
+                                    new_id1 = new_fn & xx5 & Chr(AscW(xx4) + 1) & "0000"
                                 ElseIf xx5 < 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & Chr(AscW(xx5) + 1) & "0000"
+                                    new_id1 = new_fn & Chr(AscW(xx5) + 1) & "00000"
                                 ElseIf xx5 = 9 And xx4 = 9 And xx3 = 9 And xx2 = 9 And xx1 = 9 Then
-                                    new_id1 = new_fn & "10000000"
+                                    new_id1 = new_fn & "1000000"
                                 End If
                             End If
                         End If

@@ -48,18 +48,23 @@ Public Class SalesAndItemsTests
                     End Sub)
     End Sub
 
-    ' Directories > items directory (Form62), item page: the next-code button (Button15) with no group after a code of
-    ' seven digits ending in 9 keeps the code's first digit (the item card's new_id, Form104, gave 200110 for 1200109).
+    ' Directories > items directory (Form62), item page: the next-code button (Button15), with no group, carries a code
+    ' ending in 9 into the digits before it and keeps the rest (the item card's new_id, Form104, gave 200110 for
+    ' 1200109, nothing for a letter before six digits, and A1000000 for A99999).
     <Fact>
-    Public Sub TheNextCodeAfterASevenDigitCodeKeepsItsFirstDigit()
+    Public Sub TheNextCodeAfterANineKeepsTheCodesLead()
+        Dim f = program.MainForm()
         WithScreens(Sub(boxes)
-                        Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0202")), Form62)
+                        Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
                         d.TabControl1.SelectedTab = d.TabPage3
                         Application.DoEvents()
                         d.ToolStripButton6.PerformClick()
-                        d.TextBox16.Text = "" : d.TextBox19.Text = "1200109"
-                        d.Button15.PerformClick()
-                        Assert.Equal("1200110", d.TextBox19.Text)
+                        For Each pair In {"1200109|1200110", "A300019|A300020", "A99999|A100000"}
+                            Dim p = pair.Split("|"c)
+                            d.TextBox16.Text = "" : d.TextBox19.Text = p(0)
+                            d.Button15.PerformClick()
+                            Assert.Equal(p(1), d.TextBox19.Text)
+                        Next
                     End Sub)
     End Sub
 
