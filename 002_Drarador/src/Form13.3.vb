@@ -198,17 +198,27 @@ Partial Public Class Form13
         End Try
     End Sub
     Public Sub get_frk(ByVal t1 As String, ByVal t2 As String)
+        ' Local, so the parent lookup leaves Updatee's subtree rows in data_set2 and data_row2.
+        Dim data_set2 As DataSet, data_row2 As DataRow, kk2 As Integer
         Try
             If t2 = "" Then
                 lleve = 1
-                ' Codes here are padded to 3 digits, not the 7 used in save and Updatee. For
-                ' example, "5" under a parent coded "001" gives "001005", and "25" at root gives
-                ' "025". A number above 999 matches no branch and leaves frke as it was.
+                ' Codes are padded to 7 digits, as in save and Updatee. For example, "5" under
+                ' a parent coded "0000001" gives "00000010000005", and "25" at root gives
+                ' "0000025". Above 9999999 the number is appended unpadded.
                 If t1 <= 9 Then
-                    frke = "00" & t1
+                    frke = "000000" & t1
                 ElseIf t1 <= 99 Then
-                    frke = "0" & t1
+                    frke = "00000" & t1
                 ElseIf t1 <= 999 Then
+                    frke = "0000" & t1
+                ElseIf t1 <= 9999 Then
+                    frke = "000" & t1
+                ElseIf t1 <= 99999 Then
+                    frke = "00" & t1
+                ElseIf t1 <= 999999 Then
+                    frke = "0" & t1
+                Else
                     frke = t1
                 End If
             Else
@@ -225,10 +235,18 @@ Partial Public Class Form13
                     tfr = data_row2.Item("mklfa4")
                     lleve = lleve + 1
                     If t1 <= 9 Then
-                        frke = tfr & "00" & t1
+                        frke = tfr & "000000" & t1
                     ElseIf t1 <= 99 Then
-                        frke = tfr & "0" & t1
+                        frke = tfr & "00000" & t1
                     ElseIf t1 <= 999 Then
+                        frke = tfr & "0000" & t1
+                    ElseIf t1 <= 9999 Then
+                        frke = tfr & "000" & t1
+                    ElseIf t1 <= 99999 Then
+                        frke = tfr & "00" & t1
+                    ElseIf t1 <= 999999 Then
+                        frke = tfr & "0" & t1
+                    Else
                         frke = tfr & t1
                     End If
                 End If

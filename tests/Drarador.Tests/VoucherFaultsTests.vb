@@ -551,6 +551,32 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Directories > cost centres (Form13): main centre B32 Sales with the sub-centre B32 Showroom, renumbered 7732. The
+    ' sub-centre's code follows its centre's new code, padded as a saved sub-centre's (the main centre's own row took
+    ' the sub-centre's level and code).
+    <Fact>
+    Public Sub ARenumberedCentreRecodesItsSubCentres()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form13", Sub() ProgramFixture.ClickMenu(f, "ButtonItem22")), Form13)
+                        c.ToolStripButton1.PerformClick()
+                        c.TextBox5.Text = "B32 Sales"
+                        c.ToolStripButton2.PerformClick()
+                        c.TreeView1.SelectedNode = c.TreeView1.Nodes.Cast(Of TreeNode)().Single(Function(x) x.Text = "B32 Sales")
+                        c.ToolStripMenuItem1.PerformClick()
+                        c.TextBox5.Text = "B32 Showroom"
+                        c.ToolStripButton2.PerformClick()
+                        c.TreeView1.SelectedNode = Nothing
+                        c.TreeView1.SelectedNode = c.TreeView1.Nodes.Cast(Of TreeNode)().Single(Function(x) x.Text = "B32 Sales")
+                        c.TextBox3.Text = "7732"
+                        c.ToolStripButton2.PerformClick()
+                        Dim main = Rows("select * from mklfa where mklfa2 = 'B32 Sales'").Single()
+                        Dim sub1 = Rows("select * from mklfa where mklfa2 = 'B32 Showroom'").Single()
+                        Assert.Equal({"1", "0007732", "2", "0007732" & CStr(sub1("mklfa1")).PadLeft(7, "0"c)},
+                                     {CStr(main("mklfa3")), CStr(main("mklfa4")), CStr(sub1("mklfa3")), CStr(sub1("mklfa4"))})
+                    End Sub)
+    End Sub
+
     ' A payment voucher (Form6) opened from its menu: the user leaves the number box for the grid, types a line of
     ' 45 on the account a with the statement, and adds it (through the allowance box when that shows). What went
     ' wrong, or "" when the line was saved under the number the box showed.
