@@ -860,7 +860,7 @@ Public Class Form140
     ''' <summary>
     ''' Any string argument passed as Nothing is stored as an empty string.
     ''' </summary>
-    Sub insert_record11(ByVal table_name As String, ByVal t1 As Integer, ByVal t2 As String, ByVal t3 As Integer, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String)
+    Sub insert_record11(ByVal table_name As String, ByVal t1 As Integer, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String)
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         ' The values are positional with no column list, so their order must follow the column
@@ -872,7 +872,7 @@ Public Class Form140
         Dim myCommand As New SqlCommand(strins, oCmd.Connection)
         myCommand.Parameters.AddWithValue("@t1", CStr(t1))
         myCommand.Parameters.AddWithValue("@t2", If(t2, ""))
-        myCommand.Parameters.AddWithValue("@t3", CStr(t3))
+        myCommand.Parameters.AddWithValue("@t3", If(t3, ""))
         myCommand.Parameters.AddWithValue("@t4", If(t4, ""))
         myCommand.Parameters.AddWithValue("@t5", If(t5, ""))
         myCommand.Parameters.AddWithValue("@t6", If(t6, ""))

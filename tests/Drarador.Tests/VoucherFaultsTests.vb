@@ -577,6 +577,34 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
+    ' Reports > cost-centre trial balance (Form140), zero balances shown: a payment voucher (Form6) line of 45.25
+    ' charged to the cost centre B35 Centre gives the centre a debit of 45.25 (it was stored as 45).
+    <Fact>
+    Public Sub TheCostCentreTrialBalanceKeepsAFractionalDebit()
+        Dim f = Company()
+        Dim a = Account("3507")
+        WithScreens(Sub(boxes)
+                        Dim v = CType(Opened("Form6", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0304")), Form6)
+                        Raise(v.TextBox1, "OnLeave")
+                        v.DataGrid1.Focus()
+                        Application.DoEvents()
+                        Edit(v.DataGrid1, 0, 0, "45.25")
+                        Edit(v.DataGrid1, 0, 1, a)
+                        Edit(v.DataGrid1, 0, 2, "B35 centre payment")
+                        v.DataGrid1.CurrentCell = New DataGridCell(0, 0)
+                        Application.DoEvents()
+                        v.ComboBox19.Text = "B35 Centre"
+                        Click(v.Label21)
+                        v.Button8.PerformClick()
+                        If v.GroupBox10.Visible Then v.Button1.PerformClick()
+                        Dim t = CType(Opened("Form140", Sub() ProgramFixture.ClickMenu(f, "ButtonItem31")), Form140)
+                        t.CheckBox1.Checked = True
+                        t.ToolStripButton1.PerformClick()
+                        Dim row = Rows("select * from bshow1 where bshow2 = 'B35 Centre'")
+                        Assert.True(row.Count = 1 AndAlso CStr(row(0)("bshow3")) = "45.25", String.Join(" | ", row.Select(Function(r) CStr(r("bshow3")))) & ": " & String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' A payment voucher (Form6) opened from its menu: the user leaves the number box for the grid, types a line of
     ' 45 on the account a with the statement, and adds it (through the allowance box when that shows). What went
     ' wrong, or "" when the line was saved under the number the box showed.
