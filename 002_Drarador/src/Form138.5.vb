@@ -408,7 +408,6 @@ Partial Public Class Form138
                 For rr = 0 To ListView1.Items.Count - 1
                     If ListView1.Items(rr).SubItems(2).Text = ss Then
                         If rr = 0 Then
-                            rr1 = rr1 + 1
                             Exit For
                         End If
                         Exit For

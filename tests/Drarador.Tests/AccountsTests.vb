@@ -366,6 +366,29 @@ Public Class AccountsTests
                     End Sub)
     End Sub
 
+    ' Address book (Form138), list filtered to the group AbPickGroup: the search suggestion for the first card's mobile,
+    ' double-clicked, selects that first card (it selected the second).
+    <Fact>
+    Public Sub TheAddressBookSearchSelectsTheFirstCardPicked()
+        Dim f = program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim b = CType(Opened("Form138", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0204")), Form138)
+                        For Each card In {({"AbPickFirst", "0509241371"}), ({"AbPickSecond", "0509241372"})}
+                            b.ToolStripButton4.PerformClick()
+                            b.TextBox7.Text = card(0)
+                            Raise(b.TextBox7, "OnLeave", EventArgs.Empty)
+                            b.TextBox1.Text = card(1) : b.ComboBox1.Text = "AbPickGroup"
+                            b.ToolStripButton3.PerformClick()
+                        Next
+                        b.ToolStripComboBox1.Text = "AbPickGroup"
+                        Assert.Equal("AbPickFirst", b.ListView1.Items(0).SubItems(1).Text)
+                        b.ToolStripTextBox1.Text = b.ListView1.Items(0).SubItems(2).Text
+                        b.ListView2.Items(0).Selected = True
+                        Raise(b.ListView2, "OnDoubleClick", EventArgs.Empty)
+                        Assert.True(b.ListView1.Items(0).Selected AndAlso Not b.ListView1.Items(1).Selected, String.Join(" | ", boxes.Texts))
+                    End Sub)
+    End Sub
+
     ' Membership cards (Form198): first and last browse the saved cards.
     <Fact>
     Public Sub AMembershipCardIsBrowsed()
