@@ -163,7 +163,7 @@ Partial Public Class Form143
                             Dim nn_row1 As String
 
                             ' bas136 chooses whether the row key comes from Column2 or Column15.
-                            If bas136 = 0 Then
+                            If bas136 = "0" Then
                                 nn_row1 = DataGridView1.Rows(row_index2).Cells("Column2").Value()
                             Else
                                 nn_row1 = DataGridView1.Rows(row_index2).Cells("Column15").Value()
@@ -272,7 +272,7 @@ Partial Public Class Form143
 
                         Dim nn_row1 As String
 
-                        If bas136 = 0 Then
+                        If bas136 = "0" Then
                             nn_row1 = DataGridView1.Rows(row_index2).Cells("Column2").Value()
                         Else
                             nn_row1 = DataGridView1.Rows(row_index2).Cells("Column15").Value()

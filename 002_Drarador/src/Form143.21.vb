@@ -770,13 +770,13 @@ Partial Public Class Form143
                             ' when bas136 is 1 or close_lan is "1" or "3". Column 2 is drawn when
                             ' bas136 is 0 or close_lan is "2". The pairs 10/11, 17/18 and 20/21
                             ' follow the same rule.
-                            If bas136 = 1 Or close_lan = "1" Or close_lan = "3" Then
+                            If bas136 = "1" Or close_lan = "1" Or close_lan = "3" Then
                                 If col1Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol1, Brushes.Black, New RectangleF(col1Left - 4, fono, col1Width, Convert.ToSingle(sonn)), formatCol1)
                                 End If
                             End If
                         ElseIf k = 2 Then
-                            If bas136 = 0 Or close_lan = "2" Then ' 1= rtl
+                            If bas136 = "0" Or close_lan = "2" Then ' 1= rtl
                                 If col1Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol1, Brushes.Black, New RectangleF(col1Left - 4, fono, col1Width, Convert.ToSingle(sonn)), formatCol1)
                                 End If
@@ -810,13 +810,13 @@ Partial Public Class Form143
                                 e.Graphics.DrawString(son, fontCol9, Brushes.Black, New RectangleF(col9Left - 4, fono, col9Width, Convert.ToSingle(sonn)), formatCol9)
                             End If
                         ElseIf k = 10 Then
-                            If bas136 = 1 Or close_lan = "1" Or close_lan = "3" Then
+                            If bas136 = "1" Or close_lan = "1" Or close_lan = "3" Then
                                 If col10Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol10, Brushes.Black, New RectangleF(col10Left - 4, fono, col10Width, Convert.ToSingle(sonn)), formatCol10)
                                 End If
                             End If
                         ElseIf k = 11 Then
-                            If bas136 = 0 Or close_lan = "2" Then
+                            If bas136 = "0" Or close_lan = "2" Then
                                 If col10Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol10, Brushes.Black, New RectangleF(col10Left - 4, fono, col10Width, Convert.ToSingle(sonn)), formatCol10)
                                 End If
@@ -839,13 +839,13 @@ Partial Public Class Form143
                             End If
                         ElseIf k = 16 Then
                         ElseIf k = 17 Then
-                            If bas136 = 1 Or close_lan = "1" Or close_lan = "3" Then
+                            If bas136 = "1" Or close_lan = "1" Or close_lan = "3" Then
                                 If col17Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol17, Brushes.Black, New RectangleF(col17Left - 4, fono, col17Width, Convert.ToSingle(sonn)), formatCol17)
                                 End If
                             End If
                         ElseIf k = 18 Then
-                            If bas136 = 0 Or close_lan = "2" Then
+                            If bas136 = "0" Or close_lan = "2" Then
                                 If col17Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol17, Brushes.Black, New RectangleF(col17Left - 4, fono, col17Width, Convert.ToSingle(sonn)), formatCol17)
                                 End If
@@ -855,13 +855,13 @@ Partial Public Class Form143
                                 e.Graphics.DrawString(son, fontCol19, Brushes.Black, New RectangleF(col19Left - 4, fono, col19Width, Convert.ToSingle(sonn)), formatCol19)
                             End If
                         ElseIf k = 20 Then
-                            If bas136 = 1 Or close_lan = "1" Or close_lan = "3" Then
+                            If bas136 = "1" Or close_lan = "1" Or close_lan = "3" Then
                                 If col20Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol20, Brushes.Black, New RectangleF(col20Left - 4, fono, col20Width, Convert.ToSingle(sonn)), formatCol20)
                                 End If
                             End If
                         ElseIf k = 21 Then
-                            If bas136 = 0 Or close_lan = "2" Then
+                            If bas136 = "0" Or close_lan = "2" Then
                                 If col20Show = 1 Then
                                     e.Graphics.DrawString(son, fontCol20, Brushes.Black, New RectangleF(col20Left - 4, fono, col20Width, Convert.ToSingle(sonn)), formatCol20)
                                 End If

@@ -64,6 +64,9 @@ Partial Public Class Form144
                 ' before the stored end date is read.
                 TextBox18.Text = data_row3("taa11")
                 ComboBox6.Text = data_row3("taa12")
+                ' If this changes TextBox20, its TextChanged runs the recalculation too, so it is set
+                ' before the stored end date below.
+                TextBox20.Text = data_row3("taa37")
                 ' Changing the start date recalculates the end date. The stored taa15 on the next
                 ' line then replaces that result.
                 DateTimePicker2.Text = data_row3("taa14")
@@ -73,9 +76,6 @@ Partial Public Class Form144
                 TextBox19.Text = data_row3("taa17")
                 Label27.Text = data_row3("taa18")
                 TextBox23.Text = data_row3("taa91")
-                ' If this changes TextBox20, its TextChanged runs the recalculation again and
-                ' overwrites the end date set above.
-                TextBox20.Text = data_row3("taa37")
                 DateTimePicker3.Text = data_row3("taa29")
                 old_chz = data_row3("taa72")
                 If old_chz = "1" Then

@@ -4,6 +4,10 @@ Partial Public Class Form151
 
     Private rec_insert_failed As Boolean
     Private rec_delete_failed As Boolean
+    ''' <summary>
+    ''' While set, insert_record001 and delet_record1 run on this transaction's connection.
+    ''' </summary>
+    Private sqlTrans As SqlTransaction
 
     Sub smms3()
 
@@ -344,7 +348,12 @@ Partial Public Class Form151
         Dim xxx As New SqlClient.SqlCommand("", oCmd.Connection)
         rec_insert_failed = False
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                xxx.Connection = sqlTrans.Connection
+                xxx.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
 
             Dim vals() As String = {t1, t2, t3, t4, t5, t6, t7, t8, t9, t10, t11, t12, t13, t14, t15, t16, t17, t18, t19, t20, t21, t22, t23, t24, t25, t26, t27, t28, t29, t30, t31, t32, t33, t34, t35, t36, t37, t38, t39, t40, t41, t42, t43, t44, t45, t46, t47, t48, t49, t50}
             Dim names As New List(Of String)
@@ -366,18 +375,29 @@ Partial Public Class Form151
     End Sub
 
     Sub updatee(ByVal t1 As Integer)
+        Dim cn As New SqlConnection(CSUD)
         Try
+            cn.Open()
+            sqlTrans = cn.BeginTransaction()
             ' Editing replaces the card. The row with key t1 is deleted and a new one inserted
-            ' under the same key, so every column is rewritten from the form.
+            ' under the same key, so every column is rewritten from the form. Both run in one
+            ' transaction, so a failed insert brings the deleted row back.
             Call delet_record1("libraa03", "taa01", t1)
             Call insert_record001("libraa03", t1, dtt1, ToolStripLabel4.Text, TextBox1.Text.Trim, dtt2, TextBox2.Text.Trim, TextBox7.Text.Trim, ComboBox1.Text, TextBox6.Text.Trim, TextBox3.Text.Trim, Label1.Text, Label16.Text, Label9.Text, Label21.Text, Label15.Text, Label19.Text, Label37.Text, ComboBox2.Text, dtt4, dtt5, dtt6, ComboBox3.Text, case_open, Label29.Text, Label34.Text, Label32.Text, Label35.Text, Label38.Text, ComboBox4.Text.Trim, user_name, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
             If Not rec_delete_failed And Not rec_insert_failed Then
+                sqlTrans.Commit()
                 MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+            Else
+                sqlTrans.Rollback()
             End If
 
         Catch ex As Exception
             'ِاشعار
+            If sqlTrans IsNot Nothing Then sqlTrans.Rollback()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4211")
+        Finally
+            sqlTrans = Nothing
+            cn.Close()
         End Try
     End Sub
     ''' <summary>
@@ -396,7 +416,12 @@ Partial Public Class Form151
         rec_delete_failed = False
 
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                kmd1.Connection = sqlTrans.Connection
+                kmd1.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             kmd1.ExecuteNonQuery()
 
         Catch ex As Exception

@@ -124,6 +124,26 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A rent contract (Form144) saved with its end date set by hand and 30 reminder days (TextBox20), loaded after New
+    ' (which puts 6 there), shows its stored end date (the reminder days, set last, worked the end date out again).
+    <Fact>
+    Public Sub ALoadedRentContractShowsItsStoredEndDate()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          k.ToolStripButton1.PerformClick()
+                          k.ComboBox1.Text = "RfEnd file" : k.ComboBox2.Text = "RfEnd" : k.TextBox19.Text = "6000"
+                          k.ComboBox6.SelectedItem = "شهر" : k.TextBox18.Text = "12" : k.TextBox20.Text = "30"
+                          k.DateTimePicker1.Value = k.DateTimePicker2.Value.AddMonths(13)
+                          k.ToolStripButton2.PerformClick()
+                          Dim ending = CStr(Rows("select * from drarador012 where taa03 = 'RfEnd'").Single(Function(r) CStr(r("taa28")) = "رأس")("taa15"))
+                          k.ToolStripButton1.PerformClick()
+                          k.ToolStripButton9.PerformClick()
+                          Assert.Equal("RfEnd", k.ComboBox2.Text)
+                          Assert.Equal(ending, Format(k.DateTimePicker1.Value, "yyyy/MM/dd"))
+                      End Sub)
+    End Sub
+
     ' A rent contract (Form144) and a sale contract (Form149) are deleted with their rows (the delete looked for
     ' "000001" while the save stores "1").
     <Fact>

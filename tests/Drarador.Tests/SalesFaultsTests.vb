@@ -10,9 +10,10 @@ Imports System.Reflection
 ' of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
 ' item. The industrial sales invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's
-' (Form143) line in a second unit, and an order's remaining amount typed with the divisor discount. A sales return's
-' (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item in Form251 too, and an item
-' picked after a bundle in Form263. The customer card (Form247) saved again keeps what its first save wrote.
+' (Form143) line in a second unit, an order's remaining amount typed with the divisor discount and the layout an order
+' prints on. A sales return's (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item
+' in Form251 too, and an item picked after a bundle in Form263. The customer card (Form247) saved again keeps what its
+' first save wrote.
 <Collection("program")>
 Public Class SalesFaultsTests
     Implements IDisposable
@@ -471,6 +472,38 @@ Public Class SalesFaultsTests
         Assert.True(l("Label22") > 0 And left = Val(Ctl(Of TextBox)(order, "TextBox6").Text), left & " / " & Ctl(Of TextBox)(order, "TextBox6").Text & ": " & String.Join(" // ", boxes.Texts))
     End Sub
 
+    ' An order (Form143) saved, brought back (Last) and printed with its columns as the invoice options show them goes
+    ' to the layout of those columns: without the extra price column (Column11) Report40, without the code column
+    ' (Column1) Report77. The first layout's test held whenever the code and name columns showed, and Report77's name
+    ' was mistyped. The item name choice (bas136) is empty, as a new company has it until its invoice options are
+    ' saved (the print stopped on 'Conversion from string "" to type 'Double'').
+    <Fact>
+    Public Sub AnOrderPrintsOnTheLayoutOfItsColumns()
+        bas136 = ""
+        Dim order = Open("Form143", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0409"))
+        Line(order, "B34S", "1")
+        Tool(order, "ToolStripButton2").PerformClick()
+        Application.DoEvents()
+        If Ctl(Of GroupBox)(order, "GroupBox22").Visible Then Ctl(Of Button)(order, "Button8").PerformClick()
+        Tool(order, "ToolStripButton9").PerformClick()
+        Application.DoEvents()
+        Dim g = Ctl(Of DataGridView)(order, "DataGridView1")
+        g.CurrentCell = g.Rows(0).Cells("Column3")
+        Dim layout = Function(hidden As String()) As String
+                         For i = 1 To 15
+                             g.Columns("Column" & i).Visible = Not hidden.Contains("Column" & i)
+                         Next
+                         Using New PrintDialogs
+                             Dim preview = Open("Form76", Sub() CType(Tool(order, "ToolStripSplitButton1"), ToolStripSplitButton).PerformButtonClick())
+                             Assert.True(preview IsNot Nothing, String.Join(" // ", boxes.Texts))
+                             Dim viewer As Object = Ctl(Of Control)(preview, "ReportViewer1")
+                             Return CStr(viewer.LocalReport.ReportPath)
+                         End Using
+                     End Function
+        Assert.EndsWith("Report40.rdlc", layout({"Column5", "Column6", "Column11", "Column12", "Column13", "Column14", "Column15"}))
+        Assert.EndsWith("Report77.rdlc", layout({"Column1", "Column5", "Column6", "Column12", "Column13", "Column14", "Column15"}))
+    End Sub
+
     ' The customer card (Form247) opened from the sales invoice (ButtonX2): a card saved, brought back by its number and
     ' saved again with its VAT number keeps what its first save wrote in taa25.
     <Fact>
@@ -735,4 +768,23 @@ Public Class SalesFaultsTests
         Application.DoEvents()
         Assert.Equal(5.0, Val(Ctl(Of TextBox)(inv, "TextBox6").Text))
     End Sub
+
+    ''' <summary>Cancels the print dialog the preview opens.</summary>
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
 End Class
