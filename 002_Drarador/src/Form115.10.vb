@@ -385,7 +385,9 @@ Partial Public Class Form115
                     ' When the invoice currency equals bas42, amounts stay as they are and no
                     ' foreign amount is kept. Otherwise, quantity times price is multiplied by the
                     ' TextBox1 rate, and the unconverted figure goes to mcurr. Example: 3 × 12 at
-                    ' rate 3.75 gives mcur3 135 and mcurr 36.
+                    ' rate 3.75 gives mcur3 135 and mcurr 36. The gift quantity in Column14 is
+                    ' valued at the line's price (c4), as gt3 counts it in the average cost.
+                    c4 = DataGridView1.Rows(i).Cells("Column7").Value
                     If bas42 = ComboBox3.Text Then
                         mcur3 = DataGridView1.Rows(i).Cells("Column3").Value * DataGridView1.Rows(i).Cells("Column7").Value
                         mcurr = 0

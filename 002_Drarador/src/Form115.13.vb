@@ -381,7 +381,9 @@ Partial Public Class Form115
                     ' When ComboBox3 equals bas42, amounts stay as entered. Otherwise they are
                     ' multiplied by the TextBox1 rate, and the unconverted amount goes into
                     ' defaa_o. Example: quantity 3, price 10, rate 3.75 gives per1o 112.5 and
-                    ' defaa_o 30.
+                    ' defaa_o 30. The gift quantity in Column14 is valued at the line's price
+                    ' (m_sela), as m_cast counts it in the average cost.
+                    m_sela = DataGridView1.Rows(i).Cells("Column7").Value
                     If bas42 = ComboBox3.Text Then
                         per1o = DataGridView1.Rows(i).Cells("Column3").Value * DataGridView1.Rows(i).Cells("Column7").Value
                         defaa_o = 0

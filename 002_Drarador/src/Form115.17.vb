@@ -231,9 +231,9 @@ Partial Public Class Form115
             For i As Integer = 0 To cr11
                 '-------------------------------------------------------
                 Try
-                    kind_od = DataGridView1.Rows(i).Cells("Column8").Value
+                    kind_od = DataGridView1.Rows(i).Cells("Column7").Value
                     oo = DataGridView1.Rows(i).Cells("Column1").Value
-                    oo2 = DataGridView1.Rows(i).Cells("Column3").Value
+                    oo2 = DataGridView1.Rows(i).Cells("Column4").Value
                     '-------------------------------------------------------
                     If oo = "" Then
                         pio = 1

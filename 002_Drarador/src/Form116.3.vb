@@ -461,14 +461,14 @@ Partial Public Class Form116
 
                     If RadioButton1.Checked = True Then
 
-                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas1 or dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas2 order by dedate ,bkind,daily8 "
+                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas1 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas2 order by dedate ,bkind,daily8 "
 
                     ElseIf RadioButton2.Checked = True Then
-                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas1 or dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas2 order by dedate ,bkind,daily8 "
+                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas1 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas2 order by dedate ,bkind,daily8 "
 
 
                     ElseIf RadioButton3.Checked = True Then
-                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas1 or dedate >= @strtdate and dedate <= @enddate and daily1 = @tas2 order by dedate ,bkind,daily8 "
+                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas1 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas2 order by dedate ,bkind,daily8 "
 
                     End If
 
@@ -504,14 +504,14 @@ Partial Public Class Form116
 
                     If RadioButton1.Checked = True Then
 
-                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas1 or dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas2 or dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas3 order by dedate ,bkind,daily8 "
+                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas1 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas2 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and credit = 0 and daily1 = @tas3 order by dedate ,bkind,daily8 "
 
                     ElseIf RadioButton2.Checked = True Then
-                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas1 or dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas2 or dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas3 order by dedate ,bkind,daily8 "
+                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas1 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas2 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and debt = 0 and daily1 = @tas3 order by dedate ,bkind,daily8 "
 
 
                     ElseIf RadioButton3.Checked = True Then
-                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas1 or dedate >= @strtdate and dedate <= @enddate and daily1 = @tas2 or dedate >= @strtdate and dedate <= @enddate and daily1 = @tas3 order by dedate ,bkind,daily8 "
+                        dataa = "select * from daily WHERE " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas1 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas2 or " & nnac & " = @nnab and dedate >= @strtdate and dedate <= @enddate and daily1 = @tas3 order by dedate ,bkind,daily8 "
 
                     End If
 

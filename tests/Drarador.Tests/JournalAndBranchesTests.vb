@@ -47,6 +47,43 @@ Public Class JournalAndBranchesTests
         End Try
     End Sub
 
+    ' Account reports > day book (Form116) in Arabic mode for today with two cost centres (ComboBox2, ComboBox3) and a
+    ' branch (ComboBox1): today's voucher on the second centre is listed on its own branch, and not on a branch with no
+    ' entries (the branch bound only the first centre's condition, so the second centre's lines of every branch were
+    ' listed).
+    <Fact>
+    Public Sub TheDayBookKeepsToItsBranchWithTwoCostCentres()
+        Dim f = program.MainForm()
+        Dim was = close_lan
+        close_lan = 1
+        Dim listed As New List(Of Boolean)
+        Try
+            WithScreens(Sub(boxes)
+                            If Rows("select * from drarador026 where taa01 = N'S28 طرطوس'").Count = 0 Then
+                                Dim b = CType(Opened("Form131", Sub() ProgramFixture.ClickMenu(f, "ButtonItem20")), Form131)
+                                b.TextBox1.Text = "S28 طرطوس" : b.TextBox2.Text = "S28 Tartus"
+                                b.ToolStripButton2.PerformClick()
+                                b.Close()
+                            End If
+                            SaveVoucher(f, boxes, "S28 day book", "S28 مركز ب")
+                            Dim own = CStr(Rows("select * from daily where daily1 = N'S28 مركز ب'").First()("daily10"))
+                            For Each branch In {own, "S28 طرطوس"}
+                                Dim book = CType(Opened("Form116", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0704")), Form116)
+                                book.DateTimePicker1.Value = Today : book.DateTimePicker2.Value = Today
+                                book.ComboBox1.Text = branch
+                                book.ComboBox2.Text = "S28 مركز أ" : book.ComboBox3.Text = "S28 مركز ب"
+                                book.ToolStripButton1.PerformClick()
+                                Application.DoEvents()
+                                listed.Add(book.DataGridView1.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells("DataGridViewTextBoxColumn21").Value & "") = "S2 صندوق  -7321"))
+                                book.Close()
+                            Next
+                        End Sub)
+        Finally
+            close_lan = was
+        End Try
+        Assert.Equal({True, False}, listed.ToArray())
+    End Sub
+
     ' Directories > branches (Form131): a branch chosen in the list, the choice cleared, and another branch typed and
     ' saved: it is added, and the branch chosen before keeps its name (the save renamed it).
     <Fact>
@@ -101,8 +138,9 @@ Public Class JournalAndBranchesTests
         End Using
     End Sub
 
-    ' Saves a journal voucher (Form120) of 40 between the S2 accounts (made in the chart of accounts, Form113).
-    Private Shared Sub SaveVoucher(f As Form, boxes As MessageBoxes, note As String)
+    ' Saves a journal voucher (Form120) of 40 between the S2 accounts (made in the chart of accounts, Form113), on the
+    ' cost centre given (ComboBox19) if any.
+    Private Shared Sub SaveVoucher(f As Form, boxes As MessageBoxes, note As String, Optional centre As String = "")
         For Each a In {"7321:S2 صندوق", "7322:S2 رأس المال"}
             If Rows("select * from treetable where anumber = '" & a.Split(":"c)(0) & "'").Count = 0 Then
                 Dim tree = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
@@ -119,6 +157,7 @@ Public Class JournalAndBranchesTests
         Edit(voucher.DataGridView1, 1, "Column8", "7322")
         Edit(voucher.DataGridView1, 1, "Column1", "40")
         voucher.TextBox1.Text = note
+        If centre <> "" Then voucher.ComboBox19.Text = centre
         boxes.Texts.Clear()
         voucher.ToolStripButton2.PerformClick()
         Application.DoEvents()

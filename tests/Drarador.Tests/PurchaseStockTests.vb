@@ -250,6 +250,73 @@ Public Class PurchaseStockTests
         Assert.Equal({"2"}, Rows("select * from bill where material = '" & item & "'").Select(Function(r) CStr(Val(CStr(r("mmed"))))).ToArray())
     End Sub
 
+    ' Invoices > purchase invoice (Form115): five pieces bought at 2 with one more given free (the gift column, Column14)
+    ' credit the gifts-in account (bas64, as Form72 saves it) with the gift at the line's price, 2, when the invoice is
+    ' saved and again when it is brought back by its number and saved (the gift was valued at 0 and not posted).
+    <Fact>
+    Public Sub AGiftOnAPurchaseInvoiceCreditsTheGiftsAccount()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        Dim item = NewItem(f, "B26G1", "هدية شراء ب26")
+        Dim gifts = "select * from " & Modify_table(Modify_table(Modify_table(acc(1)))) & " where bnumber = '"
+        Dim credits As New List(Of Decimal)
+        Dim was = {bas10, bas42, bas64}
+        bas10 = "0" : bas64 = acc(1)
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        Try
+            WithScreens(Sub(boxes)
+                            Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                            Edit(p.DataGridView1, "Column1", "B26G1")
+                            Edit(p.DataGridView1, "Column3", "5")
+                            Edit(p.DataGridView1, "Column14", "1")
+                            Edit(p.DataGridView1, "Column7", "2")
+                            p.ComboBox7.Text = acc(0) : p.ComboBox4.Text = acc(2)
+                            p.ToolStripButton2.PerformClick()
+                            Dim number = CStr(Val(Rows("select * from bill where material = '" & item & "'").Last()("bnumber")))
+                            credits.Add(Rows(gifts & number & "'").Sum(Function(r) CDec(Val(CStr(r("credit"))))))
+                            p.ToolStripTextBox1.Text = number
+                            Raise(p.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                            p.ToolStripButton2.PerformClick()
+                            credits.Add(Rows(gifts & number & "'").Sum(Function(r) CDec(Val(CStr(r("credit"))))))
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas42 = was(1) : bas64 = was(2)
+        End Try
+        Assert.Equal({2D, 2D}, credits.ToArray())
+    End Sub
+
+    ' Invoices > purchase invoice (Form115): the invoice's profit (Gprofit) on a box of 12 priced at 30, whose piece cost
+    ' 2 on an earlier invoice (two boxes at 24), is 30 less the box's cost, 24: 6. It took the discount column (0) for the
+    ' price and matched the quantity against the unit names, so the piece's cost was not scaled to the box (-2).
+    <Fact>
+    Public Sub APurchaseInvoicesProfitCostsTheLineInItsUnit()
+        Dim f = Company()
+        Dim acc = Accounts(f)
+        BoxItem(f, acc(0), "B26U2", "علب ربح ب26")
+        Dim profit As Object = Nothing
+        Dim was = {bas10, bas42}
+        bas10 = "0"
+        bas42 = CStr(Rows("select * from currency where csymbol = '1'").First()("cname"))
+        Try
+            WithScreens(Sub(boxes)
+                            For Each line In {"2|24", "1|30"}
+                                Dim p = CType(Opened("Form115", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0405")), Form115)
+                                Edit(p.DataGridView1, "Column1", "B26U2")
+                                Edit(p.DataGridView1, "Column3", line.Split("|"c)(0))
+                                Edit(p.DataGridView1, "Column4", "علبة ب26")
+                                Edit(p.DataGridView1, "Column7", line.Split("|"c)(1))
+                                If line = "1|30" Then profit = p.Gprofit() : Exit For
+                                p.ComboBox7.Text = acc(0) : p.ComboBox4.Text = acc(2)
+                                p.ToolStripButton2.PerformClick()
+                                p.Close()
+                            Next
+                        End Sub)
+        Finally
+            bas10 = was(0) : bas42 = was(1)
+        End Try
+        Assert.Equal(6D, CDec(profit))
+    End Sub
+
     ' Invoices > purchase invoice (Form115): leaving the number box of a new invoice on its number (no invoice has it
     ' yet) sets up the blank invoice without an error; the load read the journal of a bill row the screen had not
     ' loaded (none on a screen just opened).
