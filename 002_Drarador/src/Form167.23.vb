@@ -586,8 +586,10 @@ Partial Public Class Form167
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
+            ' jard_exp replaces data_set3, so the loop keeps this table of dates.
+            Dim dates_table As DataTable = data_set3.Tables(0)
             For i As Integer = 0 To kk3 Step 1
-                data_row3 = data_set3.Tables(0).Rows(i)
+                data_row3 = dates_table.Rows(i)
                 If i = 0 Then
                     r1_n1 = data_row3("v_end")
                     ' The balance is cumulative up to this date, not per batch. Example: in 5 and
@@ -630,7 +632,7 @@ Partial Public Class Form167
             ' SQL text as a table name, so it must be a fixed name.
             query3 = "select * from " & t1 & " where v_end <= @t2"
             ' Writes the same shared query3, data_adapter3, data_set3, kk3 and data_row3 fields
-            ' that chek_date_ex uses in its loop.
+            ' that chek_date_ex uses, which keeps its own table of dates for its loop.
             data_adapter3 = New SqlDataAdapter(query3, CSUD)
             data_adapter3.SelectCommand.Parameters.AddWithValue("@t2", If(t2, ""))
             data_set3 = New DataSet

@@ -147,7 +147,7 @@ Partial Public Class Form189
                 If RadioButton2.Checked = True Then
                     kindd = "المبيعات الآجلة"
                 Else
-                    If RadioButton2.Checked = True Then
+                    If RadioButton4.Checked = True Then
                         kindd = "المبيعات البطاقة"
                     Else
                         If RadioButton3.Checked = True Then

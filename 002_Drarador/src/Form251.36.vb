@@ -4693,9 +4693,10 @@ Partial Public Class Form251
             data_set3 = New DataSet
             data_adapter3.Fill(data_set3)
             kk3 = data_set3.Tables(0).Rows.Count - 1
+            Dim exp_table As DataTable = data_set3.Tables(0)
 
             For i = 0 To kk3
-                data_row3 = data_set3.Tables(0).Rows(i)
+                data_row3 = exp_table.Rows(i)
                 If i = 0 Then
                     r1_n1 = data_row3("v_end")
                     ' Example: date A with a_in 5 and a_out 5 nets 0 and is passed over. Date B
@@ -4746,7 +4747,7 @@ Partial Public Class Form251
             kk3 = data_set3.Tables(0).Rows.Count - 1
             Dim a_in As Decimal = "0"
             Dim a_out As Decimal = "0"
-            For i = 0 To kk3
+            For i As Integer = 0 To kk3
                 data_row3 = data_set3.Tables(0).Rows(i)
                 a_in += data_row3("a_in")
                 a_out += data_row3("a_out")

@@ -59,6 +59,57 @@ Public Class NewDatabaseAndUsersTests
         Assert.Empty(Rows("select * from basics2 where uname = 'SwDeleted'"))
     End Sub
 
+    ' Users and permissions (Form212): a new user's settings row keeps the fourth setting (bas4, as Form72's CheckBox71
+    ' sets it) in its own column (the fifth setting, bas5, was stored there).
+    <Fact>
+    Public Sub ANewUserKeepsTheFourthSetting()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim was = {bas4, bas5}
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem1303")
+                Application.DoEvents()
+                Dim u = Application.OpenForms.OfType(Of Form212)().Single()
+                bas4 = "1" : bas5 = "0"
+                u.ToolStripButton1.PerformClick()
+                u.TextBox1.Text = "SwFourth" : u.TextBox2.Text = "4321" : u.TextBox3.Text = "4321"
+                u.ToolStripButton2.PerformClick()
+            Finally
+                ProgramFixture.CloseOpened(before)
+                bas4 = was(0) : bas5 = was(1)
+            End Try
+        End Using
+        Dim row = Rows("select * from basics where uname = 'SwFourth'").Single()
+        Assert.Equal("1", CStr(row("bas4")))
+        Assert.Equal("0", CStr(row("bas5")))
+    End Sub
+
+    ' New database panel (File > New database): the first user's settings row keeps the fourth setting (bas4) in its
+    ' own column, as a new user's does in Form212 (the fifth setting, bas5, was stored there).
+    <Fact>
+    Public Sub ANewDatabasesFirstUserKeepsTheFourthSetting()
+        Dim f = program.MainForm()
+        Dim was = {bas4, bas5}
+        Dim made As List(Of DataRow) = Nothing
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0102")
+                f.TextBox3.Text = "testco43" : f.TextBox8.Text = "Fourth Setting Co"
+                f.TextBox14.Text = "admin43" : f.TextBox13.Text = "4343"
+                bas4 = "1" : bas5 = "0"
+                ProgramFixture.Click(f, "ButtonX2")
+                made = Rows("select * from basics where uname = 'admin43'")
+            Finally
+                bas4 = was(0) : bas5 = was(1)
+                ProgramFixture.LogIn(f, ProgramFixture.User, ProgramFixture.Password)
+            End Try
+        End Using
+        Assert.Equal(ProgramFixture.Company, data_base_name)
+        Assert.Equal("1", CStr(made.Single()("bas4")))
+        Assert.Equal("0", CStr(made.Single()("bas5")))
+    End Sub
+
     ' File import (Form57): another customer's code typed into the search box (TextBox1) lists none of that customer's
     ' files for a user held to his own codes, as the list on opening shows none (the search listed every file of the code).
     <Fact>

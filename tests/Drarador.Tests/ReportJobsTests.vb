@@ -137,6 +137,39 @@ Public Class ReportJobsTests
                     End Sub)
     End Sub
 
+    ' Stores > detailed daily sales: the card sales option, printed, gives the printed rows the card sales kind (the
+    ' option was tested as the credit one, so its kind was never set). The card sale is of its own item, K28.
+    <Fact>
+    Public Sub TheDetailedSalesJournalPrintsTheCardSalesKind()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim card = Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202"))
+                        Ctl(Of TabControl)(card, "TabControl1").SelectedTab = Ctl(Of TabPage)(card, "TabPage3")
+                        For Each a In {"TextBox19|K28", "TextBox18|Card28", "TextBox39|2801", "TextBox14|1", "TextBox15|1", "TextBox46|10", "TextBox28|1"}
+                            Ctl(Of TextBox)(card, a.Split("|"c)(0)).Text = a.Split("|"c)(1)
+                        Next
+                        Ctl(Of RadioButton)(card, "RadioButton1").Checked = True
+                        Ctl(Of ComboBox)(card, "ComboBox1").Text = "قطعة"
+                        Ctl(Of ComboBox)(card, "ComboBox7").SelectedIndex = 0
+                        Tool(card, "ToolStripButton7").PerformClick()
+                        card.Close()
+                        Dim invoice = Opened("Form263", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0402"))
+                        Ctl(Of ComboBox)(invoice, "ComboBox1").SelectedItem = "بطاقة"
+                        Edit(invoice, "Column1", "K28")
+                        Edit(invoice, "Column3", "1")
+                        ProgramFixture.SaveSaleWithoutStock(invoice)
+                        invoice.Close()
+                        Dim r = Opened("Form189", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0611"))
+                        Ctl(Of RadioButton)(r, "RadioButton4").Checked = True
+                        Tool(r, "ToolStripButton1").PerformClick()
+                        Assert.Contains("K28", Cells(Ctl(Of DataGridView)(r, "DataGridView1")))
+                        Using New PrintDialogs
+                            Opened("Form76", Sub() Tool(r, "ToolStripButton2").PerformClick())
+                        End Using
+                    End Sub)
+        Assert.Equal({"المبيعات البطاقة"}, Rows("select * from caltevik").Select(Function(x) CStr(x("tba33"))).Distinct())
+    End Sub
+
     ' Stores > most profitable items: the quantity shown for the item is the quantity sold.
     <Fact>
     Public Sub TheMostProfitableItemsShowTheQuantitySold()

@@ -845,4 +845,36 @@ Public Class StockFaultsTests
                         Assert.True(counts(0) > 0 AndAlso counts(0) = counts(1) AndAlso counts(2) = counts(3), String.Join(" ", counts) & " / " & String.Join(" | ", boxes.Texts))
                     End Sub)
     End Sub
+
+    ' Invoices > quotation (Form167) and sales invoice (Form263, and Form251 of bas653 and bas785 "1"): the earliest
+    ' expiry date with stock is found past a first date whose stock is all gone (the balance of that date replaced
+    ' the list of dates, and the next date was read from it).
+    <Fact>
+    Public Sub TheExpiryDateIsFoundAfterOneSoldOut()
+        Dim f = Company()
+        Dim made = Item(f, "I167E", "مادة صلاحية ب167", Account(f, "1671", "مواد ب167"))
+        For Each m In {"2027/01/01|5|0", "2027/01/01|0|5", "2027/02/01|3|0"}
+            Dim p = m.Split("|"c)
+            AccountsTests.AddRow(Modify_table(Modify_table(Modify_table(made))), "v_end=" & p(0), "a_in=" & p(1), "a_out=" & p(2))
+        Next
+        Dim found As New List(Of String), texts As New List(Of String)
+        Dim was = {bas750, bas653, bas785}
+        Try
+            WithScreens(Sub(boxes)
+                            For Each open In {"ButtonItem54|Form167|0", "ButtonItem0402|Form263|0", "ButtonItem0402|Form251|1"}
+                                Dim p = open.Split("|"c)
+                                bas750 = "0" : bas653 = p(2) : bas785 = p(2)
+                                Dim screen = Opened(p(1), Sub() ProgramFixture.ClickMenu(f, p(0)))
+                                Dim shown = boxes.Texts.Count
+                                screen.GetType().GetMethod("chek_date_ex", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase).Invoke(screen, {"I167E"})
+                                found.Add(CStr(screen.GetType().GetField("now_date_exp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(screen)))
+                                texts.AddRange(boxes.Texts.Skip(shown))
+                            Next
+                        End Sub)
+        Finally
+            bas750 = was(0) : bas653 = was(1) : bas785 = was(2)
+        End Try
+        Assert.Equal({"2027/02/01", "2027/02/01", "2027/02/01"}, found)
+        Assert.Empty(texts)
+    End Sub
 End Class
