@@ -205,7 +205,7 @@ Partial Public Class Form256
                                 bk7 = hk.Substring(tv + 1, ty - (tv + 1))
                                 If bk7.Length = 2 Then
                                     bk7 = Val(bk7)
-                                ElseIf bk7 < 9 Then
+                                ElseIf bk7 <= 9 Then
                                     bk7 = bk7 & "0"
                                 End If
                                 bk6 = Get_String_A(Val(bk6))

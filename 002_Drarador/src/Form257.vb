@@ -512,7 +512,7 @@ Public kindd1 As String
             ' number is assigned before the form is constructed in every branch. Keep that order
             ' if a branch is added.
             number = mhm1
-            Dim rs As New Form257
+            Dim rs As New Form256
             rs.Show()
         ElseIf mhm = "سند قيد" Then
             number = mhm1

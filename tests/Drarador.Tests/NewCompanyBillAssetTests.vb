@@ -1,9 +1,10 @@
 Imports System.Data.SqlClient
 
 ' On the company made through File > New database: the payment order (Form256) starts a new request and
-' saves its line, takes a line's price with tax at a fractional VAT rate and totals a line typed after a blank row,
-' the asset card (Form128) starts a new card and asks to save it, the total sales journal (Form165)
-' leaves the first user's branch free, and a new sales invoice (Form263) has its rate.
+' saves its line, takes a line's price with tax at a fractional VAT rate, totals a line typed after a blank row,
+' prints its amount's fraction in words and opens from the vouchers search, the asset card (Form128) starts a new
+' card and asks to save it, the total sales journal (Form165) leaves the first user's branch free, and a new sales
+' invoice (Form263) has its rate.
 <Collection("program")>
 Public Class NewCompanyBillAssetTests
     Private ReadOnly program As ProgramFixture
@@ -91,6 +92,92 @@ Public Class NewCompanyBillAssetTests
             End Try
         End Using
     End Sub
+
+    ' Vouchers > Payment orders: a request of 12.9 printed writes its amount in words with the fraction as ninety
+    ' (90), not nine.
+    <Fact>
+    Public Sub APaymentOrderPrintsAFractionOfNineAsNinety()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0307")
+                Dim p = Application.OpenForms.OfType(Of Form256)().Single()
+                p.TextBox1.Text = "b86 payee"
+                Cells(p.DataGridView1, 0, "Column1|b86 paper", "Column2|1", "Column3|12.9")
+                p.ToolStripButton2.PerformClick()
+                Application.DoEvents()
+                Dim number = Rows("select * from drarador50 where taa03 = 'b86 payee'").Cast(Of DataRow)().Max(Function(r) CInt(Val(r("taa01"))))
+                p.lod_card(number)
+                p.DataGridView1.CurrentCell = p.DataGridView1.Rows(0).Cells("Column1")
+                Using New PrintDialogs
+                    p.ToolStripButton4.PerformClick()
+                    Application.DoEvents()
+                End Using
+                Dim words = Get_String_A("12") & " " & bas42 & " و " & Get_String_A("90") & " " & bas511
+                Assert.True(Rows("select * from caltevik").Cast(Of DataRow)().Any(Function(x) x.ItemArray.Contains(words)), String.Join(" // ", boxes.Texts))
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' Vouchers > Vouchers search (Form257): a payment order found by its statement (TextBox8, taa08) and
+    ' double-clicked opens in the payment order screen (Form256) with its number.
+    <Fact>
+    Public Sub APaymentOrderFoundInTheSearchOpensInItsScreen()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0307")
+                Dim p = Application.OpenForms.OfType(Of Form256)().Single()
+                p.TextBox1.Text = "b86s payee"
+                p.TextBox8.Text = "b86s statement"
+                Cells(p.DataGridView1, 0, "Column1|b86s paper", "Column2|1", "Column3|5")
+                p.ToolStripButton2.PerformClick()
+                Application.DoEvents()
+                p.Close()
+                Application.DoEvents()
+                Dim number = Rows("select * from drarador50 where taa03 = 'b86s payee'").Cast(Of DataRow)().Max(Function(r) CInt(Val(r("taa01"))))
+                ProgramFixture.ClickMenu(f, "ButtonItem90")
+                Dim s = Application.OpenForms.OfType(Of Form257)().Single()
+                s.TextBox1.Text = "b86s statement"
+                Application.DoEvents()
+                s.DataGridView1.CurrentCell = s.DataGridView1.Rows(0).Cells("Column4")
+                Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.DataGridView1, {mouse})
+                GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.DataGridView1, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+                Application.DoEvents()
+                Assert.Single(Application.OpenForms.OfType(Of Form257)())
+                Dim o = Application.OpenForms.OfType(Of Form256)().Single()
+                Assert.Equal(CStr(number), o.ToolStripTextBox1.Text)
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>Cancels the print dialog the preview opens once its report is shown (Form76 RenderingComplete).</summary>
+    Private Class PrintDialogs
+        Implements IDisposable
+        Private ReadOnly timer As New Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler timer.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                           d.DialogResult = DialogResult.Cancel
+                                       Next
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            timer.Dispose()
+        End Sub
+    End Class
 
     ' Types each COLUMN|value into the grid's row, as a user does (the edit's end runs CellEndEdit).
     Private Shared Sub Cells(g As DataGridView, row As Integer, ParamArray values As String())
