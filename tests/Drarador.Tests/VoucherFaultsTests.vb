@@ -551,7 +551,8 @@ Public Class VoucherFaultsTests
                     End Sub)
     End Sub
 
-    ' Directories > cost centres (Form13): main centre B32 Sales with the sub-centre B32 Showroom, renumbered 7732. The
+    ' Directories > cost centres (Form13): main centre B32 Sales (7731, so that its sub-centre's number is none that
+    ' another test's centre is offered) with the sub-centre B32 Showroom, renumbered 7732. The
     ' sub-centre's code follows its centre's new code, padded as a saved sub-centre's (the main centre's own row took
     ' the sub-centre's level and code).
     <Fact>
@@ -560,6 +561,7 @@ Public Class VoucherFaultsTests
         WithScreens(Sub(boxes)
                         Dim c = CType(Opened("Form13", Sub() ProgramFixture.ClickMenu(f, "ButtonItem22")), Form13)
                         c.ToolStripButton1.PerformClick()
+                        c.TextBox3.Text = "7731"
                         c.TextBox5.Text = "B32 Sales"
                         c.ToolStripButton2.PerformClick()
                         c.TreeView1.SelectedNode = c.TreeView1.Nodes.Cast(Of TreeNode)().Single(Function(x) x.Text = "B32 Sales")
