@@ -190,23 +190,4 @@ Public Class CrossScreensTests
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
         Application.DoEvents()
     End Sub
-
-    ' Cancels the print dialog the preview opens once its report is shown.
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
 End Class

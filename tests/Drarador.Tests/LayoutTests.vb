@@ -417,25 +417,6 @@ Public Class LayoutTests
         End Using
     End Sub
 
-    ' Cancels the print dialog the preview opens once its report is shown.
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
-
     ' The form of that type name that the action opens.
     Private Shared Function Opened(screen As String, action As Action) As Form
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()

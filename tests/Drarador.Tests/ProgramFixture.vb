@@ -216,6 +216,26 @@ Public Class ProgramCollection
     Implements ICollectionFixture(Of ProgramFixture)
 End Class
 
+''' <summary>Cancels every print dialog (DialogForm under Mono) shown while it is alive, such as the one a report's
+''' preview opens once its report is shown.</summary>
+Public Class PrintDialogs
+    Implements IDisposable
+    Private ReadOnly timer As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        AddHandler timer.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                       d.DialogResult = DialogResult.Cancel
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+    End Sub
+End Class
+
 ''' <summary>Answers every message box the program shows while it is alive with Reply, keeping their texts.</summary>
 Public Class MessageBoxes
     Implements IDisposable

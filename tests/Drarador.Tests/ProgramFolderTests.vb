@@ -26,25 +26,6 @@ Public Class ProgramFolderTests
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ' Cancels the print dialog a save shows (DialogForm under Mono).
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
-
     Private Shared Function Count(sql As String, value As String) As Integer
         Dim ds As New DataSet
         Dim da As New SqlDataAdapter(sql, CSUD)

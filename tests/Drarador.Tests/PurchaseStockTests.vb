@@ -581,25 +581,6 @@ Public Class PurchaseStockTests
         Application.DoEvents()
     End Sub
 
-    ' Cancels the print dialog the preview opens once its report is shown.
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
-
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
         Application.DoEvents()

@@ -265,25 +265,6 @@ Public Class ReportFaultsTests
         Next
     End Function
 
-    ''' <summary>Cancels the print dialog the print opens.</summary>
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
-
     ' Invoices > sales invoice with the discount typed (bas738 "2", as Form72 saves it) and its discount box (TextBox40)
     ' left empty, saved, brought back and printed: the print goes through to the preview (it read the empty box as a
     ' Decimal and stopped on 'Conversion from string "" to type 'Decimal'').

@@ -768,23 +768,4 @@ Public Class SalesFaultsTests
         Application.DoEvents()
         Assert.Equal(5.0, Val(Ctl(Of TextBox)(inv, "TextBox6").Text))
     End Sub
-
-    ''' <summary>Cancels the print dialog the preview opens.</summary>
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
 End Class

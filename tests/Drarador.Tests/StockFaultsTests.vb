@@ -751,25 +751,6 @@ Public Class StockFaultsTests
         Application.DoEvents()
     End Sub
 
-    ' Cancels the print dialog the preview opens once its report is shown.
-    Private Class PrintDialogs
-        Implements IDisposable
-        Private ReadOnly timer As New Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler timer.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                           d.DialogResult = DialogResult.Cancel
-                                       Next
-                                   End Sub
-            timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            timer.Dispose()
-        End Sub
-    End Class
-
     ' Stores > stagnant items (Form36): after a run for a name that matches no item, a run for an item's name goes on
     ' and fills the grid (the unknown name's flag stayed set, and every later run stopped before the grid).
     <Fact>
