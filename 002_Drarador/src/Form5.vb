@@ -23,6 +23,11 @@ Public Class Form5
     Dim doo1 As Integer = 1
     Dim datese1, datese2, datese3, datese4 As String
     Dim N_R, mat_name, pi8 As String
+    ''' <summary>
+    ''' While set, delet_record4 and insert_record_drarador012 run on this transaction's connection.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
+    Dim rec_insert_failed As Boolean
     Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolStrip1.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
         ToolStrip2.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
@@ -458,6 +463,7 @@ Public Class Form5
             ' (chh2) is taa36. Inserting or removing one shifts every later column. The rent (TextBox5)
             ' goes also into taa43 as the contract's first payment, from which Form161 reads the dues.
             insert_record_drarador012("drarador012", nnb, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            If rec_insert_failed Then Exit Sub
             If nnb >= 1 Then
                 pr_photo1()
             End If
@@ -568,11 +574,18 @@ Public Class Form5
             myCommand1.Parameters.AddWithValue("@p" & (i + 1), If(values(i), ""))
         Next
 
+        rec_insert_failed = False
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                myCommand1.Connection = sqlTrans.Connection
+                myCommand1.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             myCommand1.ExecuteNonQuery()
 
         Catch ex As Exception
+            rec_insert_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2883")
         Finally
             oCmd.Connection.Close()
@@ -750,11 +763,24 @@ Public Class Form5
             kk3 = data_set3.Tables(0).Rows.Count - 1
             If kk3 >= 0 Then
                 data_row3 = data_set3.Tables(0).Rows(kk3)
-                ' An update is a delete followed by a re-insert under the same number, with no
-                ' transaction around the two steps. insert_record_drarador012 shows its own error and
-                ' returns, so this method still goes on to the photo step and the success message.
-                delet_record4("drarador012", "taa01", tt1)
-                insert_record_drarador012("drarador012", tt1, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                ' An update is a delete followed by a re-insert under the same number. Both run in one
+                ' transaction, so a failed insert brings the deleted contract back, and neither the
+                ' photo step nor the success message follows.
+                Dim cn As New SqlConnection(CSUD)
+                cn.Open()
+                sqlTrans = cn.BeginTransaction()
+                Try
+                    delet_record4("drarador012", "taa01", tt1)
+                    insert_record_drarador012("drarador012", tt1, ComboBox1.Text.Trim(), ComboBox2.Text.Trim(), "", "", TextBox4.Text.Trim(), ComboBox3.Text, "", TextBox3.Text.Trim(), TextBox1.Text.Trim(), ComboBox7.Text, ComboBox6.Text.Trim(), Label17.Text, datese1, datese4, ComboBox6.Text, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", Format(Me.DateTimePicker5.Value, "yyyy/MM/dd"), datese2, "", chh2, ComboBox10.Text, "", "", "", TextBox10.Text.Trim(), vda, TextBox5.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", ComboBox4.Text, ComboBox5.Text, ComboBox8.Text, TextBox2.Text.Trim(), TextBox7.Text.Trim(), TextBox6.Text.Trim(), TextBox9.Text.Trim(), TextBox8.Text.Trim(), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                    If rec_insert_failed Then sqlTrans.Rollback() Else sqlTrans.Commit()
+                Catch
+                    sqlTrans.Rollback()
+                    Throw
+                Finally
+                    sqlTrans = Nothing
+                    cn.Close()
+                End Try
+                If rec_insert_failed Then Exit Sub
                 pr_photo1()
                 MsgBox("تمت عملية التعديل بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.OkOnly, "تنبيه")
             End If
@@ -771,9 +797,15 @@ Public Class Form5
         Dim myCommand1 As New SqlClient.SqlCommand(r1, oCmd.Connection)
         myCommand1.Parameters.AddWithValue("@value", If(t2, ""))
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                myCommand1.Connection = sqlTrans.Connection
+                myCommand1.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             myCommand1.ExecuteNonQuery()
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2887")
         Finally
             oCmd.Connection.Close()

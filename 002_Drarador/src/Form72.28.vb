@@ -317,7 +317,7 @@ Partial Public Class Form72
 
     Private Sub RadioButton81_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton81.CheckedChanged
         If RadioButton81.Checked = True Then
-            bas240 = "1"
+            bas240 = "0"
         End If
     End Sub
 

@@ -258,7 +258,7 @@ Partial Public Class Form72
             If bas490 = "2" Then RadioButton80.Checked = True
             If bas490 = "3" Then RadioButton78.Checked = True
             If bas240 = "1" Then RadioButton82.Checked = True
-            If bas240 = "1" Then RadioButton81.Checked = True
+            If bas240 = "0" Then RadioButton81.Checked = True
             If bas379 = "1" Then RadioButton84.Checked = True
             If bas379 = "2" Then RadioButton85.Checked = True
             If bas379 = "3" Then RadioButton83.Checked = True

@@ -120,6 +120,30 @@ Public Class OptionsTests
         End Using
     End Sub
 
+    ' The item-information panel's "hide" (RadioButton81, bas240, which the sales screen Form167 reads as "0" to hide
+    ' Panel4) chosen and saved: bas240 is "0" and the screen opened again shows "hide" chosen (both choices wrote "1").
+    <Fact>
+    Public Sub HidingTheItemInformationIsKept()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim was = Stored("bas240")
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                Dim screen = Options(f)
+                Ctl(Of RadioButton)(screen, "RadioButton81").Checked = True
+                Save(screen)
+                screen.Close()
+                Assert.Equal("0", Stored("bas240"))
+                Dim again = Options(f)
+                Assert.True(Ctl(Of RadioButton)(again, "RadioButton81").Checked, "RadioButton81 not shown chosen")
+                again.Close()
+            Finally
+                Store("bas240", was)
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>Saves the open invoice options (Label7), with the material-issue credit account the save asks for.</summary>
     Private Shared Sub Save(screen As Form)
         Dim credit = Ctl(Of TextBox)(screen, "TextBox36")

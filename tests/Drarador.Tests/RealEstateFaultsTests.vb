@@ -26,6 +26,31 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A lease edited and saved while its row can't be written (the table has a column more than the save writes) keeps
+    ' its row, and neither that save nor a new lease's shows its success message (the edit deleted the row first).
+    <Fact>
+    Public Sub ALeaseWhoseRowCannotBeWrittenIsKept()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim c = CType(Opened("Form5", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0901")), Form5)
+                          Lease(c, "RfUnwritten", #1/1/2026#, #12/31/2026#)
+                          c.ToolStripButton9.PerformClick()
+                          boxes.Texts.Clear()
+                          Rows("alter table drarador012 add g4extra varchar(10)")
+                          Try
+                              c.TextBox5.Text = "13000"
+                              c.ToolStripButton2.PerformClick()
+                              c.ToolStripButton1.PerformClick()
+                              Lease(c, "RfUnwritten New", #1/1/2026#, #12/31/2026#)
+                          Finally
+                              Rows("alter table drarador012 drop column g4extra")
+                          End Try
+                          Assert.Equal("12000", CStr(Rows("select * from drarador012 where taa03 = 'RfUnwritten'").Single()("taa17")))
+                          Assert.DoesNotContain("تمت عملية التعديل بنجاح", boxes.Texts)
+                          Assert.DoesNotContain("تم اضافة العقد بنجاح", boxes.Texts)
+                      End Sub)
+    End Sub
+
     ' A rent of 1500.105 is written in words with its fraction, "مئة وخمسة" (Module13: a fraction with hundreds and units
     ' but no tens matched no case and was dropped).
     <Fact>
