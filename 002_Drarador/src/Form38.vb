@@ -40,8 +40,8 @@ Public Class Form38
     ''' </summary>
     Dim acoex As Integer
     Dim matex As Integer
-    <System.Runtime.InteropServices.DllImport("user32", EntryPoint:="ActivateKeyboardLayout", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True)> Public Shared Function ActivateKeyboardLayout(ByVal HKL As Long, _
-      ByVal flags As Long) As Long
+    <System.Runtime.InteropServices.DllImport("user32", EntryPoint:="ActivateKeyboardLayout", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True)> Public Shared Function ActivateKeyboardLayout(ByVal HKL As IntPtr, _
+      ByVal flags As Integer) As IntPtr
     End Function
 
     ''' <summary>

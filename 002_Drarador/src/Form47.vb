@@ -8,7 +8,7 @@ Imports System.Math
 ''' </summary>
 Public Class Form47
     Inherits System.Windows.Forms.Form
-    <DllImport("user32", CharSet:=CharSet.Auto, SetLastError:=True)> Public Shared Function ActivateKeyboardLayout(ByVal HKL As Long, ByVal flags As Long) As Long
+    <DllImport("user32", CharSet:=CharSet.Auto, SetLastError:=True)> Public Shared Function ActivateKeyboardLayout(ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     End Function
     Dim data_adapter As SqlClient.SqlDataAdapter
     Dim data_set As New DataSet

@@ -297,7 +297,7 @@ Partial Public Class Form6
         EntryPoint:="ActivateKeyboardLayout",
         CharSet:=System.Runtime.InteropServices.CharSet.Auto,
         SetLastError:=True)>
-    Public Shared Function ActivateKeyboardLayout(ByVal HKL As Long, ByVal flags As Long) As Long
+    Public Shared Function ActivateKeyboardLayout(ByVal HKL As IntPtr, ByVal flags As Integer) As IntPtr
     End Function
 
 End Class
