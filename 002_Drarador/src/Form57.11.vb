@@ -114,9 +114,15 @@ Partial Public Class Form57
             t361, t362, t363, t364, t365, t366, t367, t368, t369, t370, t371, t372, t373, t374, t375, t376, t377, t378, t379, t380,
             t381, t382, t383, t384, t385, t386)
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                oCmd2.Connection = sqlTrans.Connection
+                oCmd2.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             oCmd2.ExecuteNonQuery()
         Catch myerror As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A4295")
         Finally
             oCmd.Connection.Close()
@@ -241,9 +247,15 @@ Partial Public Class Form57
             t401, t402, t403, t404, t405, t406, t407, t408, t409, t410, t411, t412, t413, t414, t415, t416, t417, t418, t419, t420,
             t421, t422, t423, t424, t425, t426)
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                oCmd2.Connection = sqlTrans.Connection
+                oCmd2.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             oCmd2.ExecuteNonQuery()
         Catch myerror As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "DorroRio - A5090")
         Finally
             oCmd.Connection.Close()

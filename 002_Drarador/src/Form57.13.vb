@@ -14,7 +14,7 @@ Partial Public Class Form57
 
         Try
 
-            If RadioButton18.Checked Then
+            If RadioButton30.Checked Then
 
                 If RadioButton18.Checked = True Then
                     strSQL18 = "select * from bill2 where bill31='1' or bill31='2' order by bnumber"
@@ -25,7 +25,7 @@ Partial Public Class Form57
             Else
 
                 If RadioButton18.Checked = True Then
-                    strSQL18 = "select * from bill2 where bill40 >= @bill40 and bill31='1' or bill31='2' order by bnumber"
+                    strSQL18 = "select * from bill2 where bill40 >= @bill40 and (bill31='1' or bill31='2') order by bnumber"
                 ElseIf RadioButton19.Checked = True Then
                     strSQL18 = "select * from bill2 where bill40 >= @bill40 and (bill31='1' and bdate >= @strtdate and bdate <= @enddate or bill31='2' and bdate >= @strtdate and bdate <= @enddate) order by bnumber"
 

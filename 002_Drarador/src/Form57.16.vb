@@ -107,9 +107,15 @@ Partial Public Class Form57
         stroou = "delete from " & table_name
         Dim oAdapter As New SqlCommand(stroou, oCmd.Connection)
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                oAdapter.Connection = sqlTrans.Connection
+                oAdapter.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             oAdapter.ExecuteNonQuery()
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A1571")
         Finally
             oCmd.Connection.Close()

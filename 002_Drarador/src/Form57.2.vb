@@ -83,8 +83,8 @@ Partial Public Class Form57
         Dim k As String = "insert into " & table_name & " values ( " & String.Join(",", marks) & ")"
         Dim oCmd1 As New SqlClient.SqlCommand(k, oCmd.Connection)
         For p As Integer = 0 To vals.Length - 1
-            ' Customer_Manager passes raw DataRow values, so they are converted to String in the
-            ' call before they reach this line.
+            ' Customer_Manager passes each DataRow value through ToString, so a NULL arrives here
+            ' as an empty string.
             oCmd1.Parameters.AddWithValue(marks(p), If(vals(p), ""))
         Next
         Try
@@ -314,8 +314,8 @@ Partial Public Class Form57
             For i5 = 0 To kk13
                 data_row13 = data_set13.Tables(0).Rows(i5)
                 ' Unlike Membership, values are passed untrimmed and none goes through Val, so
-                ' they are stored as the source holds them.
-                insert_record_drarador009("drarador49", data_row13("taa01"), data_row13("taa02"), data_row13("taa03"), data_row13("taa04"), data_row13("taa05"), data_row13("taa06"), data_row13("taa07"), data_row13("taa08"), data_row13("taa09"), data_row13("taa10"), data_row13("taa11"), data_row13("taa12"), data_row13("taa13"), data_row13("taa14"), data_row13("taa15"), data_row13("taa16"), data_row13("taa17"), data_row13("taa18"), data_row13("taa19"), data_row13("taa20"), data_row13("taa21"), data_row13("taa22"), data_row13("taa23"), data_row13("taa24"), data_row13("taa25"), data_row13("taa26"), data_row13("taa27"), data_row13("taa28"), data_row13("taa29"), data_row13("taa30"), data_row13("taa31"), data_row13("taa32"), data_row13("taa33"), data_row13("taa34"), data_row13("taa35"), data_row13("taa36"), data_row13("taa37"), data_row13("taa38"), data_row13("taa39"), data_row13("taa40"), data_row13("taa41"), data_row13("taa42"), data_row13("taa43"), data_row13("taa44"), data_row13("taa45"), data_row13("taa46"), data_row13("taa47"), data_row13("taa48"), data_row13("taa49"), data_row13("taa50"))
+                ' they are stored as the source holds them; ToString turns a NULL into "".
+                insert_record_drarador009("drarador49", data_row13("taa01").ToString, data_row13("taa02").ToString, data_row13("taa03").ToString, data_row13("taa04").ToString, data_row13("taa05").ToString, data_row13("taa06").ToString, data_row13("taa07").ToString, data_row13("taa08").ToString, data_row13("taa09").ToString, data_row13("taa10").ToString, data_row13("taa11").ToString, data_row13("taa12").ToString, data_row13("taa13").ToString, data_row13("taa14").ToString, data_row13("taa15").ToString, data_row13("taa16").ToString, data_row13("taa17").ToString, data_row13("taa18").ToString, data_row13("taa19").ToString, data_row13("taa20").ToString, data_row13("taa21").ToString, data_row13("taa22").ToString, data_row13("taa23").ToString, data_row13("taa24").ToString, data_row13("taa25").ToString, data_row13("taa26").ToString, data_row13("taa27").ToString, data_row13("taa28").ToString, data_row13("taa29").ToString, data_row13("taa30").ToString, data_row13("taa31").ToString, data_row13("taa32").ToString, data_row13("taa33").ToString, data_row13("taa34").ToString, data_row13("taa35").ToString, data_row13("taa36").ToString, data_row13("taa37").ToString, data_row13("taa38").ToString, data_row13("taa39").ToString, data_row13("taa40").ToString, data_row13("taa41").ToString, data_row13("taa42").ToString, data_row13("taa43").ToString, data_row13("taa44").ToString, data_row13("taa45").ToString, data_row13("taa46").ToString, data_row13("taa47").ToString, data_row13("taa48").ToString, data_row13("taa49").ToString, data_row13("taa50").ToString)
 
                 Sppr(i5, kk13)
                 ProgressBar1.Value = ppr

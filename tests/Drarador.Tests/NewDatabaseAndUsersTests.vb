@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
-' The new database panel's currency boxes, the users and permissions screen and the file import's file list, each driven
-' from Form1.
+' The new database panel's currency boxes, the users and permissions screen and the file import's file list and copies,
+' each driven from Form1.
 <Collection("program")>
 Public Class NewDatabaseAndUsersTests
     Private ReadOnly program As ProgramFixture
@@ -132,6 +132,126 @@ Public Class NewDatabaseAndUsersTests
                     c.Open() : remove.ExecuteNonQuery()
                 End Using
             End Try
+        End Using
+    End Sub
+
+    ' File import (Form57), addresses (RadioButton3) taken from the company itself: an address keeps its taa41 to taa47
+    ' (they took taa01 to taa07).
+    <Fact>
+    Public Sub AnImportedAddressKeepsItsColumns()
+        Dim f = program.MainForm()
+        AddRow("drarador027", "taa01=B88 address", "taa41=B88 forty-one", "taa47=B88 forty-seven")
+        Import(f, ProgramFixture.Company, Sub(i) i.RadioButton3.Checked = True)
+        Dim row = Rows("select * from drarador027 where taa01 = 'B88 address'").Single()
+        Assert.Equal({"B88 forty-one", "B88 forty-seven"}, {CStr(row("taa41")), CStr(row("taa47"))})
+    End Sub
+
+    ' File import (Form57), point of sale invoices (RadioButton26) from one branch on (RadioButton31, ComboBox5) over
+    ' the whole period, without deleting (RadioButton24): only those invoices are copied (every invoice was).
+    <Fact>
+    Public Sub AnImportOfPointOfSaleInvoicesKeepsToTheBranch()
+        Dim f = program.MainForm()
+        AddRow("drarador026", "taa01=ي B88 two")
+        AddRow("bill2", "bnumber=88001", "bill31=1", "bill40=ي B88 two", "a_out=0", "a_in=0", "orderz=0")
+        AddRow("bill2", "bnumber=88002", "bill31=1", "bill40=ي B88 one", "a_out=0", "a_in=0", "orderz=0")
+        Try
+            Import(f, ProgramFixture.Company, Sub(i)
+                                                  i.RadioButton26.Checked = True : i.RadioButton24.Checked = True : i.RadioButton31.Checked = True
+                                                  i.ComboBox5.SelectedIndex = i.ComboBox5.FindStringExact("ي B88 two")
+                                              End Sub)
+        Finally
+            Exec("delete from drarador026 where taa01 = N'ي B88 two'")
+        End Try
+        Assert.Equal(2, Rows("select * from bill2 where bnumber = '88001'").Count)
+        Assert.Single(Rows("select * from bill2 where bnumber = '88002'"))
+    End Sub
+
+    ' File import (Form57), employees (RadioButton4) and customer manager cards (RadioButton35) taken from the company
+    ' itself: a row with an empty (NULL) field is copied with the field empty, and no row is lost (the NULL stopped the
+    ' copy after the table had been emptied).
+    <Fact>
+    Public Sub ImportedEmployeesAndCustomerCardsKeepRowsWithEmptyFields()
+        Dim f = program.MainForm()
+        AddRow("employee", "enumber=B88 employee", "ename=B88 named")
+        Exec("update employee set agent = NULL, taa05 = NULL where enumber = 'B88 employee'")
+        AddRow("drarador49", "taa01=88", "taa02=B88 card", "taa03=B88 card")
+        Exec("update drarador49 set taa05 = NULL where taa02 = 'B88 card'")
+        Dim employees = Rows("select * from employee").Count, cards = Rows("select * from drarador49").Count
+        Import(f, ProgramFixture.Company, Sub(i) i.RadioButton4.Checked = True)
+        Import(f, ProgramFixture.Company, Sub(i) i.RadioButton35.Checked = True)
+        Assert.Equal(employees, Rows("select * from employee").Count)
+        Assert.Equal("", CStr(Rows("select * from employee where enumber = 'B88 employee'").Single()("agent")))
+        Assert.Equal(cards, Rows("select * from drarador49").Count)
+        Assert.Equal("", CStr(Rows("select * from drarador49 where taa02 = 'B88 card'").Single()("taa05")))
+    End Sub
+
+    ' File import (Form57), users and permissions (RadioButton15): from the company itself, a settings row with an
+    ' empty (NULL) field is copied with the field empty; from a company file whose tables lack the uname column, each
+    ' table's copy stops on its first row and is rolled back. Either way the company keeps its users and settings (the
+    ' tables were emptied first and stayed so).
+    <Fact>
+    Public Sub AnImportOfUsersKeepsTheUsers()
+        Dim f = program.MainForm()
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0102")
+                f.TextBox3.Text = "testco88" : f.TextBox8.Text = "Users Source Co"
+                f.TextBox14.Text = "admin88" : f.TextBox13.Text = "8888"
+                ProgramFixture.Click(f, "ButtonX2")
+            Finally
+                ProgramFixture.LogIn(f, ProgramFixture.User, ProgramFixture.Password)
+            End Try
+        End Using
+        Dim tables = {"basics", "basics1", "basics2", "user_gaid"}
+        For Each t In tables
+            Exec("alter table " & t & " drop column uname", "testco88")
+        Next
+        Dim counts = tables.Select(Function(t) Rows("select * from " & t).Count).ToList()
+        Exec("update basics2 set bas1100 = NULL where uname = 'admin'")
+        Import(f, ProgramFixture.Company, Sub(i) i.RadioButton15.Checked = True)
+        Assert.Equal(counts, tables.Select(Function(t) Rows("select * from " & t).Count).ToList())
+        Assert.Equal("", CStr(Rows("select * from basics2 where uname = 'admin'").Single()("bas1100")))
+        Import(f, "testco88", Sub(i) i.RadioButton15.Checked = True)
+        Assert.Equal(counts, tables.Select(Function(t) Rows("select * from " & t).Count).ToList())
+        Assert.Single(Rows("select * from user_gaid where uname = 'admin'"))
+    End Sub
+
+    ' File import (Form57): the file picked as the source, the options set, ButtonX1 clicked and its question answered
+    ' Yes.
+    Private Shared Sub Import(f As Form1, file As String, choose As Action(Of Form57))
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using New MessageBoxes With {.Reply = DialogResult.Yes}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem125")
+                Dim import = Application.OpenForms.OfType(Of Form57)().Single()
+                import.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = file).Selected = True
+                Application.DoEvents()
+                choose(import)
+                ProgramFixture.Click(import, "ButtonX1")
+            Finally
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
+    ' One row of the table: the columns given as "name=value", the others empty.
+    Private Shared Sub AddRow(table As String, ParamArray values() As String)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter("select * from " & table & " where 1 = 0", CSUD).Fill(ds)
+        Dim cols = ds.Tables(0).Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).Where(Function(c) c <> "serial").ToList()
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("insert into " & table & " (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "@" & c)) & ")", cn)
+            For Each c In cols
+                Dim v = values.FirstOrDefault(Function(x) x.StartsWith(c & "="))
+                cmd.Parameters.AddWithValue("@" & c, If(v Is Nothing, "", v.Substring(c.Length + 1)))
+            Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Sub Exec(sql As String, Optional database As String = ProgramFixture.Company)
+        Using c As New SqlConnection(New SqlConnectionStringBuilder(CSUD) With {.InitialCatalog = database}.ConnectionString), cmd As New SqlCommand(sql, c)
+            c.Open() : cmd.ExecuteNonQuery()
         End Using
     End Sub
 
