@@ -405,7 +405,7 @@ Partial Public Class Form233
                 If mhm3 = "" Then
                     Dim ff As New Form103
                     ff.Show()
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim ff2 As New Form67
                     ff2.Show()
                 End If
@@ -414,10 +414,10 @@ Partial Public Class Form233
                 If mhm3 = "" Then
                     Dim ff As New Form103
                     ff.Show()
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim ff As New Form67
                     ff.Show()
-                ElseIf mhm3 = "2" Then
+                ElseIf mhm3 = "3" Then
                     Dim ff As New Form37
                     ff.Show()
                 End If
@@ -426,10 +426,10 @@ Partial Public Class Form233
                 If mhm3 = "" Then
                     Dim ff As New Form103
                     ff.Show()
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim ff As New Form67
                     ff.Show()
-                ElseIf mhm3 = "2" Then
+                ElseIf mhm3 = "3" Then
                     Dim ff As New Form37
                     ff.Show()
                 End If

@@ -94,29 +94,29 @@ Partial Public Class Form233
                 Exit Sub
             ElseIf mhm2 = "مبيع آجل" Then
                 number = mhm1
-                ' An mhm3 value other than "" or "1" opens nothing for a credit sale, because this
-                ' branch has no "2" case.
+                ' An mhm3 value other than "" or "2" opens nothing for a credit sale, because this
+                ' branch has no "3" case.
                 If mhm3 = "" Then
                     Dim Form_added2 As New Form103
                     Form_added2.Show()
                     Exit Sub
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim Form_added2 As New Form67
                     Form_added2.Show()
                     Exit Sub
                 End If
             ElseIf mhm2 = "مبيع نقدي" Then
                 number = mhm1
-                ' An mhm3 value other than "", "1" or "2" falls through without opening a form.
+                ' An mhm3 value other than "", "2" or "3" falls through without opening a form.
                 If mhm3 = "" Then
                     Dim Form_added2 As New Form103
                     Form_added2.Show()
                     Exit Sub
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim Form_added2 As New Form67
                     Form_added2.Show()
                     Exit Sub
-                ElseIf mhm3 = "2" Then
+                ElseIf mhm3 = "3" Then
                     Dim Form_added2 As New Form37
                     Form_added2.Show()
                     Exit Sub
@@ -127,11 +127,11 @@ Partial Public Class Form233
                     Dim Form_added2 As New Form103
                     Form_added2.Show()
                     Exit Sub
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim Form_added2 As New Form67
                     Form_added2.Show()
                     Exit Sub
-                ElseIf mhm3 = "2" Then
+                ElseIf mhm3 = "3" Then
                     Dim Form_added2 As New Form37
                     Form_added2.Show()
                     Exit Sub

@@ -72,15 +72,15 @@ Partial Public Class Form35
             ElseIf mhm2 = "مبيع آجل" Or mhm2 = "مبيع نقدي" Or mhm2 = "مبيع بطاقة" Then
                 Invoice_Branch = Invoice_Branch
                 number = mhm1
-                ' Empty mhm3 counts the same as "0". A value other than "0", "1" or "2" opens no
+                ' Empty mhm3 counts the same as "0". A value other than "0" to "3" opens no
                 ' sales window.
                 If mhm3 = "0" Or mhm3 = "" Then
                     Dim ofrm As New Form103
                     ofrm.Show()
-                ElseIf mhm3 = "1" Then
+                ElseIf mhm3 = "2" Then
                     Dim ofrm As New Form67
                     ofrm.Show()
-                ElseIf mhm3 = "2" Then
+                ElseIf mhm3 = "3" Then
                     Dim ofrm As New Form37
                     ofrm.Show()
                 ElseIf mhm3 = "1" Then

@@ -652,6 +652,38 @@ Public Class StockFaultsTests
         Assert.Equal(1.5, Val(CStr(Rows("select * from treetable1 where mnumber = 'G4K1'").Single()(column))))
     End Sub
 
+    ' Point of sale (Form67) bill of an item, then Stores > item movement (Form35): the sale line's "show" item
+    ' (ToolStripMenuItem2) opens the bill in the point of sale, whose lines carry fdiscount 2 (that code opened Form37).
+    <Fact>
+    Public Sub APointOfSaleLineOfTheItemMovementOpensInThePointOfSale()
+        Dim f = Company()
+        Dim acc = {Account(f, "4404", "صندوق البيع g4", "ميزانية", cash:=True), Account(f, "4405", "مبيعات g4"), Account(f, "4406", "خصم المبيعات g4")}
+        Item(f, "G4P1", "قلم g4", acc(1))
+        Dim was = {bas652, bas162, bas163, bas183, reselbox}
+        bas652 = "67" : bas162 = acc(0) : bas163 = acc(1) : bas183 = acc(2) : reselbox = "الرئيسي"
+        Try
+            WithScreens(Sub(boxes)
+                            Dim pos = CType(Opened("Form67", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0401")), Form67)
+                            pos.TextBox1.Text = "G4P1"
+                            Raise(pos.TextBox1, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                            pos.TextBox5.Text = "10"
+                            Raise(pos.TextBox5, "OnLeave", EventArgs.Empty)
+                            Using New PrintDialogs
+                                Raise(pos.Label34, "OnClick", EventArgs.Empty)
+                            End Using
+                            Dim m = CType(Opened("Form35", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0602")), Form35)
+                            m.Label26.Text = "G4P1"
+                            m.ToolStripButton1.PerformClick()
+                            Dim sale = m.DataGridView1.Rows.Cast(Of DataGridViewRow)().Last(Function(x) CStr(x.Cells("Column3").Value) = "مبيع نقدي")
+                            m.DataGridView1.CurrentCell = sale.Cells("Column3")
+                            Raise(m.DataGridView1, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+                            Opened("Form67", Sub() m.ToolStripMenuItem2.PerformClick())
+                        End Sub)
+        Finally
+            bas652 = was(0) : bas162 = was(1) : bas163 = was(2) : bas183 = was(3) : reselbox = was(4)
+        End Try
+    End Sub
+
     ' An item bought on a purchase invoice (Form115) into the company's first store from supplier 4203, paid from
     ' box 4202 when cash, on the payment kind given (Nothing: the one the invoice starts on); its full name.
     Private Function Bought(f As Form1, code As String, name As String, qty As Integer, kind As String) As String
@@ -670,14 +702,15 @@ Public Class StockFaultsTests
     End Function
 
     ' An account made in the chart of accounts (Form113), as a trading account (or of the kind given; a supplier with
-    ' RadioButton7, which copies it to the address book the invoices look suppliers up in); its full name (acom).
-    Private Function Account(f As Form1, number As String, name As String, Optional kind As String = "متاجرة", Optional supplier As Boolean = False) As String
+    ' RadioButton7, which copies it to the address book the invoices look suppliers up in; a cash account with
+    ' RadioButton8); its full name (acom).
+    Private Function Account(f As Form1, number As String, name As String, Optional kind As String = "متاجرة", Optional supplier As Boolean = False, Optional cash As Boolean = False) As String
         If Rows("select * from treetable where anumber = '" & number & "'").Count = 0 Then
             WithScreens(Sub()
                             Dim t = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
                             t.ToolStripButton1.PerformClick()
                             t.TextBox1.Text = number : t.TextBox2.Text = name : t.ComboBox1.Text = kind
-                            t.RadioButton7.Checked = supplier
+                            t.RadioButton7.Checked = supplier : t.RadioButton8.Checked = cash
                             t.ToolStripButton2.PerformClick()
                         End Sub)
         End If
