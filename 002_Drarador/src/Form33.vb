@@ -286,7 +286,7 @@ Public Class Form33
             num_row = data_set.Tables(0).Rows.Count - 1
 
             ' With no earlier rows, a zero opening-balance line is still inserted so the statement
-            ' always starts with one. camount1 is not assigned on this path.
+            ' always starts with one. camount1 keeps the 0 that new_show set.
             If num_row < 0 Then
                 insert_record("acoshow", "0", "0", strtdate, "رصيد سابق", "", "", "", "", "", 0, 0, 0)
                 Exit Sub
@@ -329,8 +329,8 @@ Public Class Form33
             names = Modify_table(names)
             names = Modify_table(names)
             names = Modify_table(names)
-            ' When CheckBox2 is off, no opening-balance line is written and camount1 is not
-            ' recalculated.
+            ' When CheckBox2 is off, no opening-balance line is written and camount1 stays 0.
+            camount1 = 0
             If CheckBox2.Checked = True Then
                 prev(names)
             End If

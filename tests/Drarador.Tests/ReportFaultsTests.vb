@@ -78,6 +78,29 @@ Public Class ReportFaultsTests
                     End Sub)
     End Sub
 
+    ' Account reports > account statement of the cash account, run again after the rent account was run from a later
+    ' day (its voucher of 40 an opening balance): the cash account's totals are the first run's (the rent account's
+    ' opening balance was added to them).
+    <Fact>
+    Public Sub AnAccountStatementDoesNotCarryTheLastAccountsOpeningBalance()
+        Dim f = Prepare()
+        WithScreens(Sub(boxes)
+                        Dim r = Opened("Form33", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0703"))
+                        Dim account = Ctl(Of TextBox)(r, "TextBox1")
+                        Dim run = Function(name As String, day As Date)
+                                      account.Text = name
+                                      Raise(account, "OnLeave", EventArgs.Empty)
+                                      Ctl(Of DateTimePicker)(r, "DateTimePicker1").Value = day
+                                      Ctl(Of DateTimePicker)(r, "DateTimePicker2").Value = day
+                                      Tool(r, "ToolStripButton1").PerformClick()
+                                      Return String.Join("/", {"Label21", "Label25", "Label23", "Label27"}.Select(Function(n) Ctl(Of Label)(r, n).Text))
+                                  End Function
+                        Dim first = run("الصندوق37  -3731", Today)
+                        run("إيجار37  -3741", Today.AddDays(1))
+                        Assert.Equal(first, run("الصندوق37  -3731", Today))
+                    End Sub)
+    End Sub
+
     ' Stock reports > sales analysis of one item, run twice in the same window: the second run gives the same quantity
     ' (salse_rep9 added its quantity to the one the first run left).
     <Fact>
