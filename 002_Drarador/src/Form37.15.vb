@@ -54,16 +54,16 @@ Partial Public Class Form37
                             ' converts it back, so the stock is rounded before the division and
                             ' the comparisons.
                             m1 = Format(m1, countn)
-                        ElseIf data_row46("taa07") = data_row47("unite1") Then
-                            If data_row47("unite2") > 0 Then
-                                m1 = CDec(data_row47("trem34") / data_row47("unite2"))
+                        ElseIf data_row46("taa07") = data_row47("unite2") Then
+                            If data_row47("sub1") > 0 Then
+                                m1 = CDec(data_row47("trem34") / data_row47("sub1"))
                                 m1 = Format(m1, countn)
                             Else
                                 m1 = 0
                             End If
-                        ElseIf data_row46("taa07") = data_row47("unite1") Then
-                            If data_row47("unite3") > 0 Then
-                                m1 = CDec(data_row47("trem34") / data_row47("unite3"))
+                        ElseIf data_row46("taa07") = data_row47("unite3") Then
+                            If data_row47("sub2") > 0 Then
+                                m1 = CDec(data_row47("trem34") / data_row47("sub2"))
                                 m1 = Format(m1, countn)
                             Else
                                 m1 = 0

@@ -164,6 +164,49 @@ Public Class SalesAndItemsTests
         End Try
     End Sub
 
+    ' Point of sale (Form37), an assembled item (0S3B) of two parts: 100 pieces of the first, and 40 pieces of the second
+    ' taken by its second unit, a box of 10 pieces: the count of bundles is the 4 boxes (the second part kept the first
+    ' part's 100, as no unit branch matched its box).
+    <Fact>
+    Public Sub AnAssembledItemsCountTakesAPartsSecondUnit()
+        Dim f = program.MainForm()
+        If Rows("select * from treetable1 where mnumber = '0S3P'").Count = 0 Then
+            WithScreens(Sub(boxes)
+                            If Rows("select * from treetable where anumber = '3S31'").Count = 0 Then
+                                Dim a = CType(Opened("Form113", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0201")), Form113)
+                                a.ToolStripButton1.PerformClick()
+                                a.TextBox1.Text = "3S31" : a.TextBox2.Text = "S3 مبيعات" : a.ComboBox1.Text = "متاجرة"
+                                a.ToolStripButton2.PerformClick()
+                            End If
+                            Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                            d.TabControl1.SelectedTab = d.TabPage3
+                            Application.DoEvents()
+                            For Each item In {"0S3P|S3 جزء أول", "0S3Q|S3 جزء بالعلبة"}
+                                d.ToolStripButton6.PerformClick()
+                                d.TextBox19.Text = item.Split("|"c)(0) : d.TextBox18.Text = item.Split("|"c)(1)
+                                d.ComboBox7.Text = Acc("3S31")
+                                d.ToolStripButton7.PerformClick()
+                            Next
+                        End Sub)
+            Exec("update treetable1 set unite1 = 'S3 قطعة', trem34 = '100' where mnumber = '0S3P'")
+            Exec("update treetable1 set unite1 = 'S3 قطعة', unite2 = 'S3 علبة', sub1 = '10', trem34 = '40' where mnumber = '0S3Q'")
+            For Each part In {"0S3P|S3 قطعة", "0S3Q|S3 علبة"}
+                Dim values = Enumerable.Range(1, 50).Select(Function(n) If(n = 3, "0S3B", If(n = 4, part.Split("|"c)(0), If(n = 6, "1", If(n = 7, part.Split("|"c)(1), "")))))
+                Exec("insert into drarador009 values ('" & String.Join("', '", values) & "')")
+            Next
+        End If
+        Using pos As New Form37()
+            Assert.Equal(4, Val(pos.chk_tajmeee("0S3B")))
+        End Using
+    End Sub
+
+    Private Shared Sub Exec(sql As String)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
     ' Types the item's code and the quantity into the invoice grid's first row, as a user does.
     Private Shared Sub Line(inv As Form263, code As String, quantity As String)
         Dim g = inv.DataGridView1
