@@ -79,10 +79,10 @@ Partial Public Class Form43
                 v2 = "مفرق"
 
                 If v1 = "" Then
-                    v1 = v2
+                    v1 = v2 : v2 = ""
 
 
-                ElseIf v2 = "" Then
+                ElseIf v2 <> "" Then
                     v2 = v2
 
                 ElseIf v3 = "" Then
@@ -107,12 +107,12 @@ Partial Public Class Form43
                 v3 = "تصدير"
 
                 If v1 = "" Then
-                    v1 = v3
+                    v1 = v3 : v3 = ""
 
                 ElseIf v2 = "" Then
-                    v2 = v3
+                    v2 = v3 : v3 = ""
 
-                ElseIf v3 = "" Then
+                ElseIf v3 <> "" Then
                     v3 = v3
 
                 ElseIf v4 = "" Then
@@ -136,15 +136,15 @@ Partial Public Class Form43
                 v4 = "موزع"
 
                 If v1 = "" Then
-                    v1 = v4
+                    v1 = v4 : v4 = ""
 
                 ElseIf v2 = "" Then
-                    v2 = v4
+                    v2 = v4 : v4 = ""
 
                 ElseIf v3 = "" Then
-                    v3 = v4
+                    v3 = v4 : v4 = ""
 
-                ElseIf v4 = "" Then
+                ElseIf v4 <> "" Then
                     v4 = v4
 
                 ElseIf v5 = "" Then
@@ -165,18 +165,18 @@ Partial Public Class Form43
 
 
                 If v1 = "" Then
-                    v1 = v5
+                    v1 = v5 : v5 = ""
 
                 ElseIf v2 = "" Then
-                    v2 = v5
+                    v2 = v5 : v5 = ""
 
                 ElseIf v3 = "" Then
-                    v3 = v5
+                    v3 = v5 : v5 = ""
 
                 ElseIf v4 = "" Then
-                    v4 = v5
+                    v4 = v5 : v5 = ""
 
-                ElseIf v5 = "" Then
+                ElseIf v5 <> "" Then
                     v5 = v5
 
 
@@ -194,22 +194,22 @@ Partial Public Class Form43
 
 
                 If v1 = "" Then
-                    v1 = v6
+                    v1 = v6 : v6 = ""
 
                 ElseIf v2 = "" Then
-                    v2 = v6
+                    v2 = v6 : v6 = ""
 
                 ElseIf v3 = "" Then
-                    v3 = v6
+                    v3 = v6 : v6 = ""
 
                 ElseIf v4 = "" Then
-                    v4 = v6
+                    v4 = v6 : v6 = ""
 
                 ElseIf v5 = "" Then
-                    v5 = v6
+                    v5 = v6 : v6 = ""
 
 
-                ElseIf v6 = "" Then
+                ElseIf v6 <> "" Then
 
                     v6 = v6
 
@@ -263,9 +263,9 @@ Partial Public Class Form43
 
 
                         If d2 = 0 Then
-                            d2 = d3
+                            d2 = d3 : d3 = 0
 
-                        ElseIf d3 = 0 Then
+                        ElseIf d3 <> 0 Then
                             d3 = d3
 
                         ElseIf d4 = 0 Then
@@ -288,12 +288,12 @@ Partial Public Class Form43
 
 
                         If d2 = 0 Then
-                            d2 = d4
+                            d2 = d4 : d4 = 0
 
                         ElseIf d3 = 0 Then
-                            d3 = d4
+                            d3 = d4 : d4 = 0
 
-                        ElseIf d4 = 0 Then
+                        ElseIf d4 <> 0 Then
                             d4 = d4
 
                         ElseIf d5 = 0 Then
@@ -313,15 +313,15 @@ Partial Public Class Form43
 
 
                         If d2 = 0 Then
-                            d2 = d5
+                            d2 = d5 : d5 = 0
 
                         ElseIf d3 = 0 Then
-                            d3 = d5
+                            d3 = d5 : d5 = 0
 
                         ElseIf d4 = 0 Then
-                            d4 = d5
+                            d4 = d5 : d5 = 0
 
-                        ElseIf d5 = 0 Then
+                        ElseIf d5 <> 0 Then
                             d5 = d5
 
                         ElseIf d6 = 0 Then
@@ -337,18 +337,18 @@ Partial Public Class Form43
                         d6 = Me.DataGridView1.Rows(rr).Cells("Column5").Value
 
                         If d2 = 0 Then
-                            d2 = d6
+                            d2 = d6 : d6 = 0
 
                         ElseIf d3 = 0 Then
-                            d3 = d6
+                            d3 = d6 : d6 = 0
 
                         ElseIf d4 = 0 Then
-                            d4 = d6
+                            d4 = d6 : d6 = 0
 
                         ElseIf d5 = 0 Then
-                            d5 = d6
+                            d5 = d6 : d6 = 0
 
-                        ElseIf d6 = 0 Then
+                        ElseIf d6 <> 0 Then
                             d6 = d6
 
                         ElseIf d7 = 0 Then
@@ -361,21 +361,21 @@ Partial Public Class Form43
                         d7 = Me.DataGridView1.Rows(rr).Cells("Column4").Value
 
                         If d2 = 0 Then
-                            d2 = d7
+                            d2 = d7 : d7 = 0
 
                         ElseIf d3 = 0 Then
-                            d3 = d7
+                            d3 = d7 : d7 = 0
 
                         ElseIf d4 = 0 Then
-                            d4 = d7
+                            d4 = d7 : d7 = 0
 
                         ElseIf d5 = 0 Then
-                            d5 = d7
+                            d5 = d7 : d7 = 0
 
                         ElseIf d6 = 0 Then
-                            d6 = d7
+                            d6 = d7 : d7 = 0
 
-                        ElseIf d7 = 0 Then
+                        ElseIf d7 <> 0 Then
                             d7 = d7
                         End If
 

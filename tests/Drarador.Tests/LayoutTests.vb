@@ -244,6 +244,30 @@ Public Class LayoutTests
                     End Sub)
     End Sub
 
+    ' Stores > price list (Form43) with the first tier (consumer) unticked and the next two (retail, export) ticked, printed (the
+    ' two-tier layout): the staged row holds the retail then the export tier, each with its own price (the retail tier was
+    ' staged twice, the export tier after it).
+    <Fact>
+    Public Sub ThePriceListPrintsTwoTiersOnce()
+        Dim f = Company()
+        WithScreens(Sub(boxes)
+                        Dim list = CType(Opened("Form43", Sub() ProgramFixture.ClickMenu(f, "ButtonItem85")), Form43)
+                        list.RadioButton2.Checked = True
+                        For i = 0 To 5
+                            list.CheckedListBox1.SetItemChecked(i, i = 3 Or i = 4)
+                        Next
+                        list.ToolStripButton1.PerformClick()
+                        Dim row = list.DataGridView1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Column54").Value) = "2211")
+                        row.Cells("Column8").Value = 3
+                        row.Cells("Column7").Value = 4
+                        Using New PrintDialogs
+                            list.ToolStripButton2.PerformClick()
+                        End Using
+                        Dim staged = Rows("select * from caltevik").Single(Function(r) CStr(r("tba5")) = "2211")
+                        Assert.Equal({"مفرق", "3", "تصدير", "4"}, {"tba15", "tba16", "tba17", "tba18"}.Select(Function(n) CStr(staged(n))))
+                    End Sub)
+    End Sub
+
     ' Stores > price list (Form43): an item's name typed in the item box (TextBox3), none picked from its list, lists
     ' that item alone.
     <Fact>
