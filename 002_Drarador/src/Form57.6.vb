@@ -36,25 +36,25 @@ Partial Public Class Form57
                     Sppr(i5, kk18)
                     ProgressBar1.Value = ppr
                     ' Arguments are positional and must keep the exact order of insert_record9's
-                    ' parameters. Each value goes through as read from the row, DBNull included.
-                    Insert_record9("bill4", data_row18("bnumber"), data_row18("acount"), data_row18("material"), data_row18("amo1"), data_row18("ppu1"), data_row18("sum1"), data_row18("amo2"), data_row18("ppu2"), data_row18("sum2"), data_row18("amo3"),
-                                            data_row18("ppu3"), data_row18("sum3"), data_row18("amo4"), data_row18("ppu4"), data_row18("sum4"), data_row18("amo5"), data_row18("ppu5"), data_row18("sum5"), data_row18("amo6"), data_row18("ppu6"), data_row18("sum6"),
-                                            data_row18("kind"), data_row18("a_out"), data_row18("a_in"), data_row18("ppu"), data_row18("s_house"), data_row18("discount"), data_row18("c_amount"), data_row18("bdate"), data_row18("payway"), data_row18("bkind"),
-                                             data_row18("price"), data_row18("mmed"), data_row18("declaration"), data_row18("scubnum"), data_row18("fdiscount"), data_row18("diskind"), data_row18("msum"), data_row18("profit"), data_row18("transport"), data_row18("place"),
-                                             data_row18("amo"), data_row18("unite"), data_row18("bname"), data_row18("brank"), data_row18("perprof"), data_row18("gprof"), data_row18("lpay"), data_row18("lsel"), data_row18("aco_bal"),
-                                             data_row18("opp_aco"), data_row18("carde"), data_row18("agent"), data_row18("m_center"), data_row18("m_discount"), data_row18("m_tran"), data_row18("v_end"), data_row18("orderz"),
-                                             data_row18("bill1"), data_row18("bill2"), data_row18("bill3"), data_row18("bill4"), data_row18("bill5"), data_row18("bill6"), data_row18("bill7"), data_row18("bill8"), data_row18("bill9"), data_row18("bill10"),
-                                             data_row18("bill11"), data_row18("bill12"), data_row18("bill13"), data_row18("bill14"), data_row18("bill15"), data_row18("bill16"), data_row18("bill17"), data_row18("bill18"), data_row18("bill19"), data_row18("bill20"),
-                                             data_row18("bill21"), data_row18("bill22"), data_row18("bill23"), data_row18("bill24"), data_row18("bill25"), data_row18("bill26"), data_row18("bill27"), data_row18("bill28"), data_row18("bill29"), data_row18("bill30"),
-                                             data_row18("bill31"), data_row18("bill32"), data_row18("bill33"), data_row18("bill34"), data_row18("bill35"), data_row18("bill36"), data_row18("bill37"), data_row18("bill38"), data_row18("bill39"), data_row18("bill40"),
-                                             data_row18("bill41"), data_row18("bill42"), data_row18("bill43"), data_row18("bill44"), data_row18("bill45"), data_row18("bill46"), data_row18("bill47"), data_row18("bill48"), data_row18("bill49"), data_row18("bill50"),
-                                             data_row18("bill51"), data_row18("bill52"), data_row18("bill53"), data_row18("bill54"), data_row18("bill55"), data_row18("bill56"), data_row18("bill57"), data_row18("bill58"), data_row18("bill59"), data_row18("bill60"),
-                                             data_row18("bill61"), data_row18("bill62"), data_row18("bill63"), data_row18("bill64"), data_row18("bill65"), data_row18("bill66"), data_row18("bill67"), data_row18("bill68"), data_row18("bill69"), data_row18("bill70"),
-                                             data_row18("bill71"), data_row18("bill72"), data_row18("bill73"), data_row18("bill74"), data_row18("bill75"), data_row18("bill76"), data_row18("bill77"), data_row18("bill78"), data_row18("bill79"), data_row18("bill80"),
-                                             data_row18("bill81"), data_row18("bill82"), data_row18("bill83"), data_row18("bill84"), data_row18("bill85"), data_row18("bill86"), data_row18("bill87"), data_row18("bill88"), data_row18("bill89"), data_row18("bill90"),
-                                             data_row18("bill91"), data_row18("bill92"), data_row18("bill93"), data_row18("bill94"), data_row18("bill95"), data_row18("bill96"), data_row18("bill97"), data_row18("bill98"), data_row18("bill99"), data_row18("bill100"),
-                                             data_row18("bill101"), data_row18("bill102"), data_row18("bill103"), data_row18("bill104"), data_row18("bill105"), data_row18("bill106"), data_row18("bill107"), data_row18("bill108"), data_row18("bill109"), data_row18("bill110"),
-                                             data_row18("bill111"), data_row18("bill112"))
+                    ' parameters. Each value goes through ToString, which turns DBNull into "".
+                    Insert_record9("bill4", data_row18("bnumber").ToString, data_row18("acount").ToString, data_row18("material").ToString, data_row18("amo1").ToString, data_row18("ppu1").ToString, data_row18("sum1").ToString, data_row18("amo2").ToString, data_row18("ppu2").ToString, data_row18("sum2").ToString, data_row18("amo3").ToString,
+                                            data_row18("ppu3").ToString, data_row18("sum3").ToString, data_row18("amo4").ToString, data_row18("ppu4").ToString, data_row18("sum4").ToString, data_row18("amo5").ToString, data_row18("ppu5").ToString, data_row18("sum5").ToString, data_row18("amo6").ToString, data_row18("ppu6").ToString, data_row18("sum6").ToString,
+                                            data_row18("kind").ToString, data_row18("a_out").ToString, data_row18("a_in").ToString, data_row18("ppu").ToString, data_row18("s_house").ToString, data_row18("discount").ToString, data_row18("c_amount").ToString, data_row18("bdate").ToString, data_row18("payway").ToString, data_row18("bkind").ToString,
+                                             data_row18("price").ToString, data_row18("mmed").ToString, data_row18("declaration").ToString, data_row18("scubnum").ToString, data_row18("fdiscount").ToString, data_row18("diskind").ToString, data_row18("msum").ToString, data_row18("profit").ToString, data_row18("transport").ToString, data_row18("place").ToString,
+                                             data_row18("amo").ToString, data_row18("unite").ToString, data_row18("bname").ToString, data_row18("brank").ToString, data_row18("perprof").ToString, data_row18("gprof").ToString, data_row18("lpay").ToString, data_row18("lsel").ToString, data_row18("aco_bal").ToString,
+                                             data_row18("opp_aco").ToString, data_row18("carde").ToString, data_row18("agent").ToString, data_row18("m_center").ToString, data_row18("m_discount").ToString, data_row18("m_tran").ToString, data_row18("v_end").ToString, data_row18("orderz").ToString,
+                                             data_row18("bill1").ToString, data_row18("bill2").ToString, data_row18("bill3").ToString, data_row18("bill4").ToString, data_row18("bill5").ToString, data_row18("bill6").ToString, data_row18("bill7").ToString, data_row18("bill8").ToString, data_row18("bill9").ToString, data_row18("bill10").ToString,
+                                             data_row18("bill11").ToString, data_row18("bill12").ToString, data_row18("bill13").ToString, data_row18("bill14").ToString, data_row18("bill15").ToString, data_row18("bill16").ToString, data_row18("bill17").ToString, data_row18("bill18").ToString, data_row18("bill19").ToString, data_row18("bill20").ToString,
+                                             data_row18("bill21").ToString, data_row18("bill22").ToString, data_row18("bill23").ToString, data_row18("bill24").ToString, data_row18("bill25").ToString, data_row18("bill26").ToString, data_row18("bill27").ToString, data_row18("bill28").ToString, data_row18("bill29").ToString, data_row18("bill30").ToString,
+                                             data_row18("bill31").ToString, data_row18("bill32").ToString, data_row18("bill33").ToString, data_row18("bill34").ToString, data_row18("bill35").ToString, data_row18("bill36").ToString, data_row18("bill37").ToString, data_row18("bill38").ToString, data_row18("bill39").ToString, data_row18("bill40").ToString,
+                                             data_row18("bill41").ToString, data_row18("bill42").ToString, data_row18("bill43").ToString, data_row18("bill44").ToString, data_row18("bill45").ToString, data_row18("bill46").ToString, data_row18("bill47").ToString, data_row18("bill48").ToString, data_row18("bill49").ToString, data_row18("bill50").ToString,
+                                             data_row18("bill51").ToString, data_row18("bill52").ToString, data_row18("bill53").ToString, data_row18("bill54").ToString, data_row18("bill55").ToString, data_row18("bill56").ToString, data_row18("bill57").ToString, data_row18("bill58").ToString, data_row18("bill59").ToString, data_row18("bill60").ToString,
+                                             data_row18("bill61").ToString, data_row18("bill62").ToString, data_row18("bill63").ToString, data_row18("bill64").ToString, data_row18("bill65").ToString, data_row18("bill66").ToString, data_row18("bill67").ToString, data_row18("bill68").ToString, data_row18("bill69").ToString, data_row18("bill70").ToString,
+                                             data_row18("bill71").ToString, data_row18("bill72").ToString, data_row18("bill73").ToString, data_row18("bill74").ToString, data_row18("bill75").ToString, data_row18("bill76").ToString, data_row18("bill77").ToString, data_row18("bill78").ToString, data_row18("bill79").ToString, data_row18("bill80").ToString,
+                                             data_row18("bill81").ToString, data_row18("bill82").ToString, data_row18("bill83").ToString, data_row18("bill84").ToString, data_row18("bill85").ToString, data_row18("bill86").ToString, data_row18("bill87").ToString, data_row18("bill88").ToString, data_row18("bill89").ToString, data_row18("bill90").ToString,
+                                             data_row18("bill91").ToString, data_row18("bill92").ToString, data_row18("bill93").ToString, data_row18("bill94").ToString, data_row18("bill95").ToString, data_row18("bill96").ToString, data_row18("bill97").ToString, data_row18("bill98").ToString, data_row18("bill99").ToString, data_row18("bill100").ToString,
+                                             data_row18("bill101").ToString, data_row18("bill102").ToString, data_row18("bill103").ToString, data_row18("bill104").ToString, data_row18("bill105").ToString, data_row18("bill106").ToString, data_row18("bill107").ToString, data_row18("bill108").ToString, data_row18("bill109").ToString, data_row18("bill110").ToString,
+                                             data_row18("bill111").ToString, data_row18("bill112").ToString)
                 Next
             End If
 
@@ -91,9 +91,9 @@ Partial Public Class Form57
                 data_row22 = data_set22.Tables(0).Rows(i5)
                 Sppr(i5, kk22)
                 ProgressBar1.Value = ppr
-                insert_record7("bond4", data_row22("debt"), data_row22("credit"), data_row22("acount"), data_row22("declaration"), data_row22("dedate"), data_row22("bnumber"), data_row22("bkind"), data_row22("bnote"), data_row22("gacount"), data_row22("bal1"), data_row22("bal2"), data_row22("bname"),
-                data_row22("brank"), data_row22("carde"), data_row22("orderz"), data_row22("bon1"), data_row22("bon2"), data_row22("bon3"), data_row22("bon4"), data_row22("bon5"), data_row22("bon6"), data_row22("bon7"), data_row22("bon8"), data_row22("bon9"),
-                data_row22("bon10"), data_row22("bon11"), data_row22("bon12"), data_row22("bon13"), data_row22("bon14"), data_row22("bon15"), data_row22("bon16"), data_row22("bon17"), data_row22("bon18"), data_row22("bon19"), data_row22("bon20"))
+                insert_record7("bond4", data_row22("debt").ToString, data_row22("credit").ToString, data_row22("acount").ToString, data_row22("declaration").ToString, data_row22("dedate").ToString, data_row22("bnumber").ToString, data_row22("bkind").ToString, data_row22("bnote").ToString, data_row22("gacount").ToString, data_row22("bal1").ToString, data_row22("bal2").ToString, data_row22("bname").ToString,
+                data_row22("brank").ToString, data_row22("carde").ToString, data_row22("orderz").ToString, data_row22("bon1").ToString, data_row22("bon2").ToString, data_row22("bon3").ToString, data_row22("bon4").ToString, data_row22("bon5").ToString, data_row22("bon6").ToString, data_row22("bon7").ToString, data_row22("bon8").ToString, data_row22("bon9").ToString,
+                data_row22("bon10").ToString, data_row22("bon11").ToString, data_row22("bon12").ToString, data_row22("bon13").ToString, data_row22("bon14").ToString, data_row22("bon15").ToString, data_row22("bon16").ToString, data_row22("bon17").ToString, data_row22("bon18").ToString, data_row22("bon19").ToString, data_row22("bon20").ToString)
             Next
             ProgressBar1.Value = 0
         Catch ex As Exception
@@ -122,9 +122,9 @@ Partial Public Class Form57
                 Sppr(i5, kk22)
                 ProgressBar1.Value = ppr
                 ' These fifteen columns must stay in insert_record5420's parameter order.
-                insert_record5420("drarador026", data_row22("taa01"), data_row22("taa02"), data_row22("taa03"), data_row22("taa04"), data_row22("taa05"), data_row22("taa06"),
-                  data_row22("taa07"), data_row22("taa08"), data_row22("taa09"), data_row22("taa10"), data_row22("taa11"), data_row22("taa12"),
-                  data_row22("taa13"), data_row22("taa14"), data_row22("taa15"))
+                insert_record5420("drarador026", data_row22("taa01").ToString, data_row22("taa02").ToString, data_row22("taa03").ToString, data_row22("taa04").ToString, data_row22("taa05").ToString, data_row22("taa06").ToString,
+                  data_row22("taa07").ToString, data_row22("taa08").ToString, data_row22("taa09").ToString, data_row22("taa10").ToString, data_row22("taa11").ToString, data_row22("taa12").ToString,
+                  data_row22("taa13").ToString, data_row22("taa14").ToString, data_row22("taa15").ToString)
             Next
 
             ProgressBar1.Value = 0
@@ -141,8 +141,8 @@ Partial Public Class Form57
                 ProgressBar1.Value = ppr
                 ' libraa13 and libraa16 share this ten-column insert, so both tables must keep the
                 ' same taa01..taa10 layout.
-                insert_record5421("libraa13", data_row22("taa01"), data_row22("taa02"), data_row22("taa03"), data_row22("taa04"), data_row22("taa05"), data_row22("taa06"),
-                  data_row22("taa07"), data_row22("taa08"), data_row22("taa09"), data_row22("taa10"))
+                insert_record5421("libraa13", data_row22("taa01").ToString, data_row22("taa02").ToString, data_row22("taa03").ToString, data_row22("taa04").ToString, data_row22("taa05").ToString, data_row22("taa06").ToString,
+                  data_row22("taa07").ToString, data_row22("taa08").ToString, data_row22("taa09").ToString, data_row22("taa10").ToString)
             Next
 
             ProgressBar1.Value = 0
@@ -157,8 +157,8 @@ Partial Public Class Form57
                 data_row22 = data_set22.Tables(0).Rows(i5)
                 Sppr(i5, kk22)
                 ProgressBar1.Value = ppr
-                insert_record5421("libraa16", data_row22("taa01"), data_row22("taa02"), data_row22("taa03"), data_row22("taa04"), data_row22("taa05"), data_row22("taa06"),
-                  data_row22("taa07"), data_row22("taa08"), data_row22("taa09"), data_row22("taa10"))
+                insert_record5421("libraa16", data_row22("taa01").ToString, data_row22("taa02").ToString, data_row22("taa03").ToString, data_row22("taa04").ToString, data_row22("taa05").ToString, data_row22("taa06").ToString,
+                  data_row22("taa07").ToString, data_row22("taa08").ToString, data_row22("taa09").ToString, data_row22("taa10").ToString)
             Next
 
             ProgressBar1.Value = 0

@@ -185,6 +185,23 @@ Public Class NewDatabaseAndUsersTests
         Assert.Equal("", CStr(Rows("select * from drarador49 where taa02 = 'B88 card'").Single()("taa05")))
     End Sub
 
+    ' File import (Form57), payment vouchers (RadioButton12) taken from the company itself: a voucher line with an empty
+    ' (NULL) field is copied with the field empty, and no line is lost (the NULL stopped the copy after bond3 was emptied).
+    <Fact>
+    Public Sub AnImportOfVouchersKeepsLinesWithEmptyFields()
+        Dim f = program.MainForm()
+        AddRow("bond3", "bnumber=88601", "acount=B88 account", "declaration=B88 voucher")
+        Exec("update bond3 set bnote = NULL where declaration = 'B88 voucher'")
+        Dim lines = Rows("select * from bond3").Count
+        Try
+            Import(f, ProgramFixture.Company, Sub(i) i.RadioButton12.Checked = True)
+            Assert.Equal(lines, Rows("select * from bond3").Count)
+            Assert.Equal("", CStr(Rows("select * from bond3 where declaration = 'B88 voucher'").Single()("bnote")))
+        Finally
+            Exec("delete from bond3 where declaration = 'B88 voucher'")
+        End Try
+    End Sub
+
     ' File import (Form57), users and permissions (RadioButton15): from the company itself, a settings row with an
     ' empty (NULL) field is copied with the field empty; from a company file whose tables lack the uname column, each
     ' table's copy stops on its first row and is rolled back. Either way the company keeps its users and settings (the
