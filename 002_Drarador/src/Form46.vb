@@ -168,8 +168,8 @@ Public Class Form46
         Dim data_row1 As DataRow
         Dim ckind As String
         Dim kk, noitem As Integer
-        Dim a_in, a_out As Integer
-        Dim l1 As Integer
+        Dim a_in, a_out As Decimal
+        Dim l1 As Decimal
         Dim round As Long
         Dim ill, ill1 As Decimal
         ill1 = 0

@@ -170,17 +170,32 @@ Public Class ReportJobsTests
         Assert.Equal({"المبيعات البطاقة"}, Rows("select * from caltevik").Select(Function(x) CStr(x("tba33"))).Distinct())
     End Sub
 
-    ' Stores > most profitable items: the quantity shown for the item is the quantity sold.
+    ' Stores > most profitable items: the quantity shown for the item is the quantity sold, a part of a unit too.
     <Fact>
     Public Sub TheMostProfitableItemsShowTheQuantitySold()
         Dim f = Prepare()
-        WithScreens(Sub(boxes)
-                        Dim r = Opened("Form46", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0607"))
-                        Raise(Ctl(Of Label)(r, "Label3"), "OnClick", EventArgs.Empty)
-                        Dim shown = CType(Ctl(Of DataGrid)(r, "DataGrid1").DataSource, DataTable)
-                        Dim row = shown.Rows.Cast(Of DataRow)().Single(Function(x) CStr(x("material")).EndsWith("R28"))
-                        Assert.Equal(3, CInt(row("amount")))
-                    End Sub)
+        Dim table = Modify_table(Modify_table(Modify_table(CStr(Rows("select * from treetable1 where mcom like '%R28'").First()("mcom")))))
+        Try
+            For Each sold In {3D, 2.5D}
+                Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update " & table & " set a_out = @a where bkind = 'مبيع نقدي'", cn)
+                    cmd.Parameters.AddWithValue("@a", sold)
+                    cn.Open()
+                    cmd.ExecuteNonQuery()
+                End Using
+                WithScreens(Sub(boxes)
+                                Dim r = Opened("Form46", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0607"))
+                                Raise(Ctl(Of Label)(r, "Label3"), "OnClick", EventArgs.Empty)
+                                Dim shown = CType(Ctl(Of DataGrid)(r, "DataGrid1").DataSource, DataTable)
+                                Dim row = shown.Rows.Cast(Of DataRow)().Single(Function(x) CStr(x("material")).EndsWith("R28"))
+                                Assert.Equal(sold, CDec(row("amount")))
+                            End Sub)
+            Next
+        Finally
+            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update " & table & " set a_out = 3 where bkind = 'مبيع نقدي'", cn)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
     End Sub
 
     ' Account reports > value added tax > input and output VAT review: Print opens the preview.
