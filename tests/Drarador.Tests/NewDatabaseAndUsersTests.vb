@@ -154,6 +154,7 @@ Public Class NewDatabaseAndUsersTests
         AddRow("drarador026", "taa01=ي B88 two")
         AddRow("bill2", "bnumber=88001", "bill31=1", "bill40=ي B88 two", "a_out=0", "a_in=0", "orderz=0")
         AddRow("bill2", "bnumber=88002", "bill31=1", "bill40=ي B88 one", "a_out=0", "a_in=0", "orderz=0")
+        Dim copied, kept As Integer
         Try
             Import(f, ProgramFixture.Company, Sub(i)
                                                   i.RadioButton26.Checked = True : i.RadioButton24.Checked = True : i.RadioButton31.Checked = True
@@ -161,9 +162,11 @@ Public Class NewDatabaseAndUsersTests
                                               End Sub)
         Finally
             Exec("delete from drarador026 where taa01 = N'ي B88 two'")
+            copied = Rows("select * from bill2 where bnumber = '88001'").Count : kept = Rows("select * from bill2 where bnumber = '88002'").Count
+            Exec("delete from bill2 where bnumber in ('88001', '88002')")
         End Try
-        Assert.Equal(2, Rows("select * from bill2 where bnumber = '88001'").Count)
-        Assert.Single(Rows("select * from bill2 where bnumber = '88002'"))
+        Assert.Equal(2, copied)
+        Assert.Equal(1, kept)
     End Sub
 
     ' File import (Form57), employees (RadioButton4) and customer manager cards (RadioButton35) taken from the company
