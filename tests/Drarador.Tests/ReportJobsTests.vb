@@ -175,13 +175,16 @@ Public Class ReportJobsTests
     Public Sub TheMostProfitableItemsShowTheQuantitySold()
         Dim f = Prepare()
         Dim table = Modify_table(Modify_table(Modify_table(CStr(Rows("select * from treetable1 where mcom like '%R28'").First()("mcom")))))
+        Dim setSold = Sub(quantity As Decimal)
+                          Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update " & table & " set a_out = @a where bkind = 'مبيع نقدي'", cn)
+                              cmd.Parameters.AddWithValue("@a", quantity)
+                              cn.Open()
+                              cmd.ExecuteNonQuery()
+                          End Using
+                      End Sub
         Try
             For Each sold In {3D, 2.5D}
-                Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update " & table & " set a_out = @a where bkind = 'مبيع نقدي'", cn)
-                    cmd.Parameters.AddWithValue("@a", sold)
-                    cn.Open()
-                    cmd.ExecuteNonQuery()
-                End Using
+                setSold(sold)
                 WithScreens(Sub(boxes)
                                 Dim r = Opened("Form46", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0607"))
                                 Raise(Ctl(Of Label)(r, "Label3"), "OnClick", EventArgs.Empty)
@@ -191,10 +194,7 @@ Public Class ReportJobsTests
                             End Sub)
             Next
         Finally
-            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("update " & table & " set a_out = 3 where bkind = 'مبيع نقدي'", cn)
-                cn.Open()
-                cmd.ExecuteNonQuery()
-            End Using
+            setSold(3D)
         End Try
     End Sub
 
