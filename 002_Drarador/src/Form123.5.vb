@@ -5,20 +5,21 @@ Partial Public Class Form123
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Try
 
-            ' The add-permission check runs only for language codes 1, 2 and 3. Codes 1 and 3 both
-            ' show the Arabic text.
+            ' The add-permission check runs only for language codes 1, 2 and 3, and only for a save
+            ' that adds: a group (TabPage2 always inserts) or an employee not loaded from the tree.
+            ' Codes 1 and 3 both show the Arabic text.
             If close_lan = "1" Then
-                If uempa = 0 Then
+                If uempa = 0 And (TabControl1.SelectedTab Is TabPage2 Or selected_mat = "") Then
                     MsgBox("عذراً أنت لاتملك صلاحية الاضافة", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                     Exit Sub
                 End If
             ElseIf close_lan = "2" Then
-                If uempa = 0 Then
+                If uempa = 0 And (TabControl1.SelectedTab Is TabPage2 Or selected_mat = "") Then
                     MsgBox("Sorry you do not have permission save", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "Warning")
                     Exit Sub
                 End If
             ElseIf close_lan = "3" Then
-                If uempa = 0 Then
+                If uempa = 0 And (TabControl1.SelectedTab Is TabPage2 Or selected_mat = "") Then
                     MsgBox("عذراً أنت لاتملك صلاحية الاضافة", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                     Exit Sub
                 End If

@@ -322,6 +322,28 @@ Public Class AccountsTests
         Assert.Equal(2, Rows("select * from libraa23 where taa02 = '926201'").Count)
     End Sub
 
+    ' Employees directory (Form123): a user who may edit employees but not add them chooses one, changes the father's
+    ' name and saves; the change is saved (the add permission was asked for every save, so edits were refused).
+    <Fact>
+    Public Sub AnEmployeeIsEditedWithoutTheAddPermission()
+        Dim f = program.MainForm()
+        Dim add = uempa, edit = uempu
+        Try
+            WithScreens(Sub(boxes)
+                            Dim d = Employee(f, "9263", "EmEditOnly")
+                            d.ToolStripButton2.PerformClick()
+                            uempa = "0" : uempu = "1"
+                            ChooseEmployee(d, "EmEditOnly")
+                            d.TextBox15.Text = "EmFather"
+                            d.ToolStripButton2.PerformClick()
+                        End Sub)
+            Assert.Equal("EmFather", CStr(Rows("select * from employee where ename = 'EmEditOnly'").Single()("father")))
+        Finally
+            uempa = add : uempu = edit
+            Exec("delete from employee where enumber like @n", "@n", "9263%")
+        End Try
+    End Sub
+
     ' Chart of accounts (Form113) > account groups (Form179): a group chosen from the list, renamed and saved, is saved
     ' again when Save is pressed a second time (its own new name was reported as in use, since the serial kept from
     ' the load was that of the row the first save replaced).
