@@ -270,10 +270,9 @@ Partial Public Class Form12
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
 
-        ' AND binds tighter than OR, so a row is deleted when (t1 = t2 and t3 = t4 and t5 = t6) or
-        ' (t1 = t2 and t5 = t6). Rows matching t1 and t5 go whatever t3 holds. t1, t3 and t5 are
-        ' column names pasted into the text; only t2, t4 and t6 are bound as values.
-        Dim strSQL As String = "delete from " + table_name + " where " + t1 + " = @t2 and " + t3 + " = @t4 and " + t5 + " = @t6 or " + t1 + " = @t2 and " + t5 + " = @t6"
+        ' A row is deleted when all three pairs match. t1, t3 and t5 are column names pasted into
+        ' the text; only t2, t4 and t6 are bound as values.
+        Dim strSQL As String = "delete from " + table_name + " where " + t1 + " = @t2 and " + t3 + " = @t4 and " + t5 + " = @t6"
         Dim oCmd1 As New SqlCommand(strSQL, oCmd.Connection)
         oCmd1.Parameters.AddWithValue("@t2", If(t2, ""))
         oCmd1.Parameters.AddWithValue("@t4", If(t4, ""))
