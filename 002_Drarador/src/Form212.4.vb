@@ -1500,9 +1500,9 @@ Partial Public Class Form212
                 ElseIf Val(g.Item("ucpr1s")) = "0" Then
                     CheckBox172.Checked = False
                 End If
-                If Val(g.Item("utrads")) = "1" Then
+                If Val(g.Item("ucpr1p")) = "1" Then
                     CheckBox125.Checked = True
-                ElseIf Val(g.Item("utrads")) = "0" Then
+                ElseIf Val(g.Item("ucpr1p")) = "0" Then
                     CheckBox125.Checked = False
                 End If
                 If Val(g.Item("ucprs")) = "1" Then

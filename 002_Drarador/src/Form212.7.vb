@@ -1525,9 +1525,9 @@ Partial Public Class Form212
                 ucpr1s = "0"
             End If
             If CheckBox125.Checked = True Then
-                utrads = "1"
+                ucpr1p = "1"
             Else
-                utrads = "0"
+                ucpr1p = "0"
             End If
             If CheckBox124.Checked = True Then
                 ucprs = "1"
@@ -1553,6 +1553,16 @@ Partial Public Class Form212
                 uc161 = "1"
             Else
                 uc161 = "0"
+            End If
+            If CheckBox304.Checked = True Then
+                uc157 = "1"
+            Else
+                uc157 = "0"
+            End If
+            If CheckBox285.Checked = True Then
+                uc158 = "1"
+            Else
+                uc158 = "0"
             End If
 
             ' In each pair the higher-numbered radio gives "1": RadioButton22 feeds uc148 with "1"
@@ -1719,9 +1729,9 @@ Partial Public Class Form212
 
             ' Arguments are positional, so their order has to match update_record's parameter list
             ' exactly. A shifted entry hands every later value to the wrong parameter. Variables
-            ' this method never assigns, such as ucpr1p, uc48, uc144, uc145, uc157, uc158, uc162
-            ' to uc171 and uc196 to uc300, are passed with whatever value they already hold. ser
-            ' is passed last and is also not set here.
+            ' this method never assigns, such as uc48, uc144, uc145, uc162 to uc171 and uc196 to
+            ' uc300, are passed with whatever value they already hold. ser is passed last and is
+            ' also not set here.
             update_record("user_gaid", uname, upass, udate, upchang, ugs, uacounts, uacounta, uacountu, uacountd, uacountp, umats, umata, umatu, umatd, umatp, uaddrs, uaddra, uaddru, uaddrd, uaddrp, uemps, uempa, uempu, uempd, uempp, usells, usella, usellu, uselld, usellp, ubuys, ubuya, ubuyu, ubuyd, ubuyp, uresells, uresella, uresellu, ureselld, uresellp, urebuys, urebuya, urebuyu, urebuyd, urebuyp, ufirsts, ufirsta, ufirstu, ufirstd, ufirstp, ubonds, ubonda, ubondu, ubondd, ubondp, ugets, ugeta, ugetu, ugetd, ugetp, upays, upaya, upayu, upayd, upayp, ubals, ubala, ubalu, ubald, ubalp, udailys, udailya, udailyu, udailyd, udailyp, ufbonds, ufbonda, ufbondu, ufbondd, ufbondp, ubshows, ubshowp, uashows, uashowp, uscals, uscalp, uages, uagep, utbs, utbp, ummovs, ummovp, umpros, umprop, uballs, uballp, uovers, uoverp, uminvs, uminvp, umstills, umstillp, umshorts, umshortp, ummprofs, ummprofp, umatmovs, umatmovp, ucdraws, ucdrawp, umovers, umoverp, ummmovs, ummmovp, ubalances, ubalancep, uprofs, uprofp, ubays, ubayp, urank, udbooks, udbookp, ubprofs, ubprofp, umprofs, umprofp, utrads, utradp, uplists, uplistp, ucds, ucda, ucdu, ucdd, ucdp, ucbs, ucba, ucbu, ucbd, ucbp, ucss, ucsa, ucsu, ucsd, ucsp, ucbos, ucbop, ucprs, ucprp, ucpr1s, ucpr1p, uc1, uc2, uc3, uc4, uc5, uc6, uc7, uc8, uc9, uc10, uc11, uc12, uc13, uc14, uc15, uc16, uc17, uc18, uc19, uc20, uc21, uc22, uc23, uc24, uc25, uc26, uc27, uc28, uc29, uc30, uc31, uc32, uc33, uc34, uc35, uc36, uc37, uc38, uc39, uc40, uc41, uc42, uc43, uc44, uc45, uc46, uc47, uc48, uc49, uc50, uc51, uc52, uc53, uc54, uc55, uc56, uc57, uc58, uc59, uc60, uc61, uc62, uc63, uc64, uc65, uc66, uc67, uc68, uc69, uc70, uc71, uc72, uc73, uc74, uc75, uc76, uc77, uc78, uc79, uc80, uc81, uc82, uc83, uc84, uc85, uc86, uc87, uc88, uc89, uc90, uc91, uc92, uc93, uc94, uc95, uc96, uc97, uc98, uc99, uc100, uc101, uc102, uc103, uc104, uc105, uc106, uc107, uc108, uc109, uc110, uc111, uc112, uc113, uc114, uc115, uc116, uc117, uc118, uc119, uc120, uc121, uc122, uc123, uc124, uc125, uc126, uc127, uc128, uc129, uc130, uc131, uc132, uc133, uc134, uc135, uc136, uc137, uc138, uc139, uc140, uc141, uc142, uc143, uc144, uc145, uc146, uc147, uc148, uc149, uc150, uc151, uc152, uc153, uc154, uc155, uc156, uc157, uc158, uc159, uc160, uc161, uc162, uc163, uc164, uc165, uc166, uc167, uc168, uc169, uc170, uc171, uc172, uc173, uc174, uc175, uc176, uc177, uc178, uc179, uc180, uc181, uc182, uc183, uc184, uc185, uc186, uc187, uc188, uc189, uc190, uc191, uc192, uc193, uc194, uc195, uc196, uc197, uc198, uc199, uc200, uc201, uc202, uc203, uc204, uc205, uc206, uc207, uc208, uc209, uc210, uc211, uc212, uc213, uc214, uc215, uc216, uc217, uc218, uc219, uc220, uc221, uc222, uc223, uc224, uc225, uc226, uc227, uc228, uc229, uc230, uc231, uc232, uc233, uc234, uc235, uc236, uc237, uc238, uc239, uc240, uc241, uc242, uc243, uc244, uc245, uc246, uc247, uc248, uc249, uc250, uc251, uc252, uc253, uc254, uc255, uc256, uc257, uc258, uc259, uc260, uc261, uc262, uc263, uc264, uc265, uc266, uc267, uc268, uc269, uc270, uc271, uc272, uc273, uc274, uc275, uc276, uc277, uc278, uc279, uc280, uc281, uc282, uc283, uc284, uc285, uc286, uc287, uc288, uc289, uc290, uc291, uc292, uc293, uc294, uc295, uc296, uc297, uc298, uc299, uc300, ser)
 
             ' An empty ComboBox2 leaves all defaults rows unchanged; only a chosen value is copied

@@ -1588,9 +1588,9 @@ Partial Public Class Form212
             End If
 
             If CheckBox125.Checked = True Then
-                utrads = "1"
+                ucpr1p = "1"
             Else
-                utrads = "0"
+                ucpr1p = "0"
             End If
 
             If CheckBox124.Checked = True Then

@@ -85,6 +85,43 @@ Public Class NewDatabaseAndUsersTests
         Assert.Equal("0", CStr(row("bas5")))
     End Sub
 
+    ' Users and permissions (Form212): a user's sales delivery orders report (CheckBox125) is kept apart from the
+    ' currencies' definition (CheckBox300), which wrote the same column after it, and an edited user keeps the point of
+    ' sale sales analysis report (CheckBox304) as ticked (the edit wrote the value left from the last save).
+    <Fact>
+    Public Sub AUserKeepsTheDeliveryOrdersReportAndThePointOfSaleAnalysis()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem1303")
+                Application.DoEvents()
+                Dim u = Application.OpenForms.OfType(Of Form212)().Single()
+                Dim reload = Sub()
+                                 u.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text.Trim = ProgramFixture.User).Selected = True
+                                 Application.DoEvents()
+                                 u.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text.Trim = "SwReports").Selected = True
+                                 Application.DoEvents()
+                             End Sub
+                u.ToolStripButton1.PerformClick()
+                u.TextBox1.Text = "SwReports" : u.TextBox2.Text = "4321" : u.TextBox3.Text = "4321"
+                u.CheckBox125.Checked = False : u.CheckBox300.Checked = True : u.CheckBox304.Checked = True
+                u.ToolStripButton2.PerformClick()
+                reload()
+                Assert.Equal({False, True}, {u.CheckBox125.Checked, u.CheckBox300.Checked})
+                u.CheckBox125.Checked = True : u.CheckBox300.Checked = False : u.CheckBox304.Checked = False
+                u.ToolStripButton2.PerformClick()
+                reload()
+                Assert.Equal({True, False, False}, {u.CheckBox125.Checked, u.CheckBox300.Checked, u.CheckBox304.Checked})
+            Finally
+                ProgramFixture.CloseOpened(before)
+                For Each t In {"user_gaid", "basics", "basics1", "basics2"}
+                    Exec("delete from " & t & " where uname = 'SwReports'")
+                Next
+            End Try
+        End Using
+    End Sub
+
     ' New database panel (File > New database): the first user's settings row keeps the fourth setting (bas4) in its
     ' own column, as a new user's does in Form212 (the fifth setting, bas5, was stored there).
     <Fact>
