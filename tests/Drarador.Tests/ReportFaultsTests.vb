@@ -167,6 +167,33 @@ Public Class ReportFaultsTests
                     End Sub)
     End Sub
 
+    ' An invoice's lines with cost and profit (Form242), printed (Label7) with no header row for its title, which no
+    ' screen makes: the line is staged under the licence name (hamza40) that the preview reads, with its number and item
+    ' in the columns the print with a header row gives them (the empty header was two values short before the name and
+    ' four before the line, so the preview showed nothing).
+    <Fact>
+    Public Sub TheInvoiceProfitPrintStagesItsLineWithoutAHeaderRow()
+        program.MainForm()
+        Try
+            WithScreens(Sub(boxes)
+                            f242_mhm1 = "990242"
+                            Dim s = Opened("Form242", Sub() Call New Form242().Show())
+                            Dim grid = Ctl(Of DataGridView)(s, "DataGridView1")
+                            grid.Rows.Add(2)
+                            grid.Rows(0).Cells("Column1").Value = "L242"
+                            Using New PrintDialogs
+                                Opened("Form76", Sub() Raise(Ctl(Of Label)(s, "Label7"), "OnClick", EventArgs.Empty))
+                            End Using
+                            Dim staged = Rows("select * from caltevik").Where(Function(x) CStr(x("hamza40")) = tarkhname).ToList()
+                            Assert.Equal({"1", "L242"}, {CStr(staged.Single()("tba30")), CStr(staged.Single()("tba50"))})
+                        End Sub)
+        Finally
+            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from caltevik where tba46 = 'L242' or tba50 = 'L242'", cn)
+                cn.Open() : cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Once: the report headers (the report wizard), the accounts, the invoice options' accounts (saved), the item card,
     ''' a cash sales invoice of 3 and a journal voucher of 40 from the cash account to rent, as a user makes them.
