@@ -326,10 +326,8 @@ Partial Public Class Form77
         oCmd.Connection = New SqlClient.SqlConnection(CSUD)
 
         Dim sttr As String
-        ' AND binds tighter than OR, so this reads (t1 = @v2 and t3 = @v4 and t5 = @v6) or (t1 =
-        ' @v2 and t5 = @v6). Any row whose t1 and t5 columns match is deleted whatever its t3
-        ' value.
-        sttr = "delete from " & QuoteIdentifier(table_name) & " where " & QuoteIdentifier(t1) & " = @v2 and " & QuoteIdentifier(t3) & " = @v4 and " & QuoteIdentifier(t5) & " = @v6 or " & QuoteIdentifier(t1) & " = @v2 and " & QuoteIdentifier(t5) & " = @v6"
+        ' A row is deleted when all three pairs match.
+        sttr = "delete from " & QuoteIdentifier(table_name) & " where " & QuoteIdentifier(t1) & " = @v2 and " & QuoteIdentifier(t3) & " = @v4 and " & QuoteIdentifier(t5) & " = @v6"
         Dim cmd5 As New SqlClient.SqlCommand(sttr, oCmd.Connection)
         cmd5.Parameters.AddWithValue("@v2", If(t2, ""))
         cmd5.Parameters.AddWithValue("@v4", If(t4, ""))
