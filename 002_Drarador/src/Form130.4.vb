@@ -198,7 +198,7 @@ Partial Public Class Form130
             aaaddy = Me.DataGridView1.Rows(uu).Cells("Column22").Value
             color_nf = Me.DataGridView1.Rows(uu).Cells("Column15").Value
             ' Records in drarador028 are keyed by the row's position in the grid, not by a value in
-            ' the row. Sorting or removing rows changes which record a row matches.
+            ' the row (the grid is not sortable). Removing rows changes which record a row matches.
             n_row_n = uu
 
             Dim cb1 As DevComponents.DotNetBar.Controls.DataGridViewComboBoxExColumn = Me.DataGridView2.Columns("Column6")

@@ -14,8 +14,8 @@ Partial Public Class Form130
             aaaddy = DataGridView1.Rows(uu).Cells("Column22").Value
             color_nf = DataGridView1.Rows(uu).Cells("Column15").Value
             ' The detail rows are keyed by the master code plus this grid row index, stored as
-            ' text. Re-sorting or reordering DataGridView1 changes which detail record a row
-            ' matches.
+            ' text. The form's Load makes DataGridView1's columns not sortable so that a row keeps
+            ' its index.
             n_row_n = uu
             Dim com1 As DevComponents.DotNetBar.Controls.DataGridViewComboBoxExColumn = Me.DataGridView2.Columns("Column6")
             ' Cleared so choices from the previously picked item do not carry over.

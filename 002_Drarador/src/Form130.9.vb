@@ -377,6 +377,11 @@ Partial Public Class Form130
         Try
             ToolStrip1.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
             ToolStrip2.Renderer = New ToolStripProfessionalRenderer(mnuColoring)
+            ' The lines' options (drarador028) are keyed by the line's row position, so a click on a
+            ' column header must not sort the lines.
+            For Each c As DataGridViewColumn In DataGridView1.Columns
+                c.SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
             Me.Text = "فاتورة مبيعات " & comp_name
             ' number is a shared hand-off value. Empty means a new bill. It is reset to "" so the
             ' next opening does not reuse it.

@@ -9,7 +9,8 @@ Imports System.Reflection
 ' the customer typed in full in form253, an earlier form253 sale picked by name and the goods-delivery account (4301)
 ' of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
-' item. The industrial sales invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's
+' item. The industrial sales invoice (Form130) saved again, with a mistyped rate and its line's options after a
+' header click. The profit stored for an order's
 ' (Form143) line in a second unit, an order's remaining amount typed with the divisor discount and the layout an order
 ' prints on. A sales return's (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item
 ' in Form251 too, and an item picked after a bundle in Form263. The customer card (Form247) saved again keeps what its
@@ -400,6 +401,37 @@ Public Class SalesFaultsTests
         Tool(inv, "ToolStripButton2").PerformClick()
         Application.DoEvents()
         Assert.Equal(before, {Rows("select * from history").Count, Rows("select * from drarador36").Count})
+    End Sub
+
+    ' An industrial sales invoice's (Form130) two lines clicked, then a click on the code column's header, then a click
+    ' on the line of B1301: that line still has one options row (drarador028), as the lines keep their places (the
+    ' header click sorted them, and the click stored a second row for B1301 under its new place).
+    <Fact>
+    Public Sub AnIndustrialInvoicesLineKeepsItsOptionsAfterAHeaderClick()
+        Dim inv = Industrial("")
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        Dim mouseUp = Sub(row As DataGridViewRow)
+                          g.CurrentCell = row.Cells("Column1")
+                          g.GetType().GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                          Application.DoEvents()
+                      End Sub
+        Try
+            For Each c In {"0|B1302", "1|B1301"}
+                Dim row = g.Rows(CInt(c.Split("|"c)(0)))
+                row.Cells("Column1").Value = c.Split("|"c)(1) : row.Cells("Column2").Value = "ستارة ب130" : row.Cells("Column22").Value = "1"
+                mouseUp(row)
+            Next
+            Dim header = g.Columns("Column1").Index
+            g.GetType().GetMethod("OnColumnHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellMouseEventArgs(header, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+            Application.DoEvents()
+            mouseUp(g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Column1").Value) = "B1301"))
+            Assert.True(Rows("select * from drarador028 where taa01 = 'B1301'").Count = 1, String.Join(" // ", boxes.Texts))
+        Finally
+            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from drarador028 where taa01 in ('B1301', 'B1302')", cn)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
     End Sub
 
     ' An order (Form143) line sold in the item's second unit (a box of 12, B34W, typed by the box's code B34X) stores the
