@@ -31,8 +31,8 @@ Partial Public Class Form103
     Public Sub Infooo(ByVal t1 As Integer)
 
         ' Any failure, such as a bad row index, a database error, a missing column or a NULL that
-        ' cannot be cast, ends the method silently. Whatever was already added to the lists stays
-        ' there.
+        ' cannot be cast, ends the method with its message shown. Whatever was already added to the
+        ' lists stays there.
         Try
 
             ' A tgbn of -1 means no row has been shown yet, so the first call always records t1
@@ -1334,7 +1334,7 @@ Partial Public Class Form103
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -9,8 +9,8 @@ Imports System.Reflection
 ' the customer typed in full in form253, an earlier form253 sale picked by name and the goods-delivery account (4301)
 ' of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
-' item. The industrial sales invoice (Form130) saved again, with a mistyped rate and its line's options after a
-' header click. The profit stored for an order's
+' item and the item's stock panel with a store without an English name. The industrial sales invoice (Form130) saved
+' again, with a mistyped rate and its line's options after a header click. The profit stored for an order's
 ' (Form143) line in a second unit, an order's remaining amount typed with the divisor discount and the layout an order
 ' prints on. A sales return's (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item
 ' in Form251 too, and an item picked after a bundle in Form263. The customer card (Form247) saved again keeps what its
@@ -431,6 +431,31 @@ Public Class SalesFaultsTests
                 cn.Open()
                 cmd.ExecuteNonQuery()
             End Using
+        End Try
+    End Sub
+
+    ' A VAT sales invoice's (Form103) line of B34S while a store has no English name (sname1 NULL): the item's stock
+    ' panel (ListView4) stops at that store and its message is shown (it stopped with no word).
+    <Fact>
+    Public Sub TheItemsStockPanelShowsWhyItStopped()
+        Dim exec = Sub(sql As String)
+                       Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+                           cn.Open()
+                           cmd.ExecuteNonQuery()
+                       End Using
+                   End Sub
+        exec("insert into stores1 (snumber, sname, sdef) values ('9976', 'مستودع ب76', '0')")
+        Try
+            Dim inv = Invoice("1")
+            boxes.Texts.Clear()
+            Line(inv, "B34S", "1")
+            Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+            g.CurrentCell = g.Rows(0).Cells("Column2")
+            g.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Application.DoEvents()
+            Assert.True(boxes.Texts.Any(Function(t) t.Contains("DBNull")), String.Join(" // ", boxes.Texts))
+        Finally
+            exec("delete from stores1 where snumber = '9976'")
         End Try
     End Sub
 
