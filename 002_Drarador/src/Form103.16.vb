@@ -29,7 +29,7 @@ Partial Public Class Form103
         ' A cell is kept only when exactly one stores1 row has that name; no match or several
         ' matches both replace it with the store selected in ComboBox2.
         While j <= cr11
-            w8 = DataGridView1.Rows(j).Cells("Column10").Value
+            w8 = DataGridView1.Rows(j).Cells("Column11").Value
             mySelectQuery = "select * from stores1 where sname = @sname "
             Dim Cmd8 As New SqlDataAdapter(mySelectQuery, CSUD)
             ' An empty cell is looked up as an empty name, so it also gets the selected store
@@ -43,7 +43,7 @@ Partial Public Class Form103
                 ff7901B = ff7901
                 ff7901B = "0"
             Else
-                DataGridView1.Rows(j).Cells("Column10").Value = ComboBox2.Text.Trim
+                DataGridView1.Rows(j).Cells("Column11").Value = ComboBox2.Text.Trim
             End If
             j = j + 1
         End While

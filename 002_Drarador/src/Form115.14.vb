@@ -6,7 +6,7 @@ Partial Public Class Form115
 
     End Sub
     ''' <summary>
-    ''' Checks each grid row's store name in Column21 against stores1 for rows 0 to cr11. Any name
+    ''' Checks each grid row's store name in Column11 against stores1 for rows 0 to cr11. Any name
     ''' that does not match exactly one store row is replaced with the store picked in ComboBox2.
     ''' </summary>
     Sub Chek_store()
@@ -17,7 +17,7 @@ Partial Public Class Form115
 
         data_set23 = New DataSet()
         For j = 0 To cr11
-            st1 = DataGridView1.Rows(j).Cells("Column21").Value
+            st1 = DataGridView1.Rows(j).Cells("Column11").Value
             se23 = "select * from stores1 where sname = @sname "
             data_adap23 = New SqlDataAdapter(se23, CSUD)
             ' An empty cell is looked up as an empty name, so it only survives if exactly one
@@ -29,7 +29,7 @@ Partial Public Class Form115
             ' ex1 is the row count minus one. So 0 means one match and the name is kept. Both no
             ' match (-1) and duplicate matches (1 or more) reset the cell.
             If ex1 <> 0 Then
-                DataGridView1.Rows(j).Cells("Column21").Value = ComboBox2.Text.Trim
+                DataGridView1.Rows(j).Cells("Column11").Value = ComboBox2.Text.Trim
             Else
 
             End If

@@ -4,7 +4,7 @@ Partial Public Class Form176
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Checks each grid row's Column10 store name against stores1, with one query per row.
+    ''' Checks each grid row's Column11 store name against stores1, with one query per row.
     ''' </summary>
     Sub Chek_store()
         Dim selves As String
@@ -15,7 +15,7 @@ Partial Public Class Form176
         ' Runs over rows 0 to cr11, so cr11 must hold a valid last row index before the call; a
         ' larger value makes Rows(j) throw.
         For j = "0" To cr11
-            selves = DataGridView1.Rows(j).Cells("Column10").Value
+            selves = DataGridView1.Rows(j).Cells("Column11").Value
             query = "select * from stores1 where sname = @sname "
             data_adapter = New SqlDataAdapter(query, Module1.CSUD)
             ' An empty cell is sent as an empty name, so the parameter always has a value.
@@ -27,7 +27,7 @@ Partial Public Class Form176
             ' names (1 or more). Only a name that matches exactly one store is kept; any other
             ' value is replaced by the store chosen in ComboBox2.
             If kk1 <> 0 Then
-                DataGridView1.Rows(j).Cells("Column10").Value = ComboBox2.Text.Trim
+                DataGridView1.Rows(j).Cells("Column11").Value = ComboBox2.Text.Trim
             Else
                 Dim res As Double = kk1
                 Dim cry As Double = "0"

@@ -28,7 +28,7 @@ Partial Public Class Form251
         ' Each grid row up to cr11 is checked by store name. A row whose name matches exactly one
         ' store keeps it; a row matching none or several gets the current ComboBox2 store instead.
         For j = "0" To cr11
-            namm = DataGridView1.Rows(j).Cells("Column10").Value
+            namm = DataGridView1.Rows(j).Cells("Column11").Value
             strSQL = "select * from stores1 where sname = @sname "
             Dim data_adapter As SqlDataAdapter = New SqlDataAdapter(strSQL, CSUD)
             ' An empty cell is sent as an empty string, which then goes through the matching rule
@@ -44,7 +44,7 @@ Partial Public Class Form251
                 Dim kkl1 As Double = kkl
                 kkl1 = "0"
             Else
-                DataGridView1.Rows(j).Cells("Column10").Value = ComboBox2.Text.Trim
+                DataGridView1.Rows(j).Cells("Column11").Value = ComboBox2.Text.Trim
             End If
         Next
     End Sub

@@ -20,7 +20,7 @@ Partial Public Class Form263
         ' The range 0 to cr11 is inclusive, so cr11 must not exceed the last grid row index, or
         ' Rows(j) throws.
         For j = "0" To cr11
-            yr = DataGridView1.Rows(j).Cells("Column10").Value
+            yr = DataGridView1.Rows(j).Cells("Column11").Value
 
             yr1 = "select * from stores1 where sname = @sname "
 
@@ -33,7 +33,7 @@ Partial Public Class Form263
             ' A name is kept only when exactly one store row has it. No match gives kop = -1 and
             ' two rows give kop = 1, so both cases take the store selected in ComboBox2.
             If kop <> 0 Then
-                DataGridView1.Rows(j).Cells("Column10").Value = ComboBox2.Text.Trim
+                DataGridView1.Rows(j).Cells("Column11").Value = ComboBox2.Text.Trim
             Else
                 Dim hi As Double = kop : hi = "0"
             End If

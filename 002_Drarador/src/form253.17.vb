@@ -31,7 +31,7 @@ Partial Public Class form253
 
         For j = 0 To cr11
 
-            store = DataGridView1.Rows(j).Cells("Column10").Value
+            store = DataGridView1.Rows(j).Cells("Column11").Value
 
             sql1 = "select * from stores1 where sname = @sname "
 
@@ -48,7 +48,7 @@ Partial Public Class form253
             p = ss.Tables(0).Rows.Count - 1
 
             If p <> 0 Then
-                DataGridView1.Rows(j).Cells("Column10").Value = ComboBox2.Text.Trim
+                DataGridView1.Rows(j).Cells("Column11").Value = ComboBox2.Text.Trim
             End If
 
         Next

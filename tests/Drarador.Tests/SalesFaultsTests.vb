@@ -10,7 +10,8 @@ Imports System.Reflection
 ' of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
 ' item and the item's stock panel with a store without an English name. The industrial sales invoice (Form130) saved
-' again, with a mistyped rate and its line's options after a header click. The profit stored for an order's
+' again, with a mistyped rate and its line's options after a header click. The store check of Form115 and Form263
+' (Chek_store). The profit stored for an order's
 ' (Form143) line in a second unit, an order's remaining amount typed with the divisor discount and the layout an order
 ' prints on. A sales return's (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item
 ' in Form251 too, and an item picked after a bundle in Form263. The customer card (Form247) saved again keeps what its
@@ -457,6 +458,25 @@ Public Class SalesFaultsTests
         Finally
             exec("delete from stores1 where snumber = '9976'")
         End Try
+    End Sub
+
+    ' The store check (Chek_store) of the purchase invoice (Form115) and of the sales invoice (Form263): a line whose
+    ' store (Column11) is no store gets the invoice's store; its tax rate (Form115's Column21) or total (Form263's
+    ' Column10) stays (the check read and overwrote those columns).
+    <Fact>
+    Public Sub TheStoreCheckSetsTheLinesStore()
+        For Each screen In {"Form115|Column21", "Form263|Column10"}
+            Dim p = screen.Split("|"c)
+            Dim inv = If(p(0) = "Form263", Invoice("0"), Open("Form115", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0405")))
+            Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+            g.Rows(0).Cells(p(1)).Value = "15"
+            g.Rows(0).Cells("Column11").Value = "لا مستودع ب34"
+            inv.GetType().GetField("cr11", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(inv, 0)
+            inv.GetType().GetMethod("Chek_store").Invoke(inv, Nothing)
+            Assert.Equal("15", CStr(g.Rows(0).Cells(p(1)).Value))
+            Assert.Equal(Ctl(Of ComboBox)(inv, "ComboBox2").Text.Trim, CStr(g.Rows(0).Cells("Column11").Value))
+            inv.Close()
+        Next
     End Sub
 
     ' An order (Form143) line sold in the item's second unit (a box of 12, B34W, typed by the box's code B34X) stores the
