@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 
-' The items directory's search, the sales invoice and the restaurant's point of sale, each driven from Form1's menus.
+' The items directory's search and item card, the sales invoice and the restaurant's point of sale, each driven from
+' Form1's menus.
 <Collection("program")>
 Public Class SalesAndItemsTests
     Private ReadOnly program As ProgramFixture
@@ -198,6 +199,26 @@ Public Class SalesAndItemsTests
         Using pos As New Form37()
             Assert.Equal(4, Val(pos.chk_tajmeee("0S3B")))
         End Using
+    End Sub
+
+    ' Directories > items directory > Tools > item card (Form104): a card of the confirmation list (drarador019) whose
+    ' later fields were never filled (NULL, as a card written outside the card screen has them) picked in the list: the
+    ' card says why it is not shown whole (those fields kept the card shown before, with no word).
+    <Fact>
+    Public Sub ACardWithEmptyFieldsSaysWhyItIsNotShownWhole()
+        Dim f = program.MainForm()
+        Exec("insert into drarador019 (mnumber, mname, mcom, mfraction, flength, mchek, unite1, trem1, trem25) values ('D77', 'بطاقة ب77', 'x', '', '', '1', 'قطعة', '', '')")
+        Try
+            WithScreens(Sub(boxes)
+                            Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                            Dim card = CType(Opened("Form104", Sub() d.ToolStripMenuItem8.PerformClick()), Form104)
+                            card.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text = "D77").Selected = True
+                            Application.DoEvents()
+                            Assert.True("D77" = card.TextBox12.Text AndAlso boxes.Texts.Any(Function(t) t.Contains("DBNull")), String.Join(" | ", boxes.Texts))
+                        End Sub)
+        Finally
+            Exec("delete from drarador019 where mnumber = 'D77'")
+        End Try
     End Sub
 
     Private Shared Sub Exec(sql As String)
