@@ -9,7 +9,9 @@ Imports System.Reflection
 ' the customer typed in full in form253, an earlier form253 sale picked by name and the goods-delivery account (4301)
 ' of a deleted delivery order. In Form103
 ' the amount due typed, a line after a blank row (also in Form251 and Form263) and bundles (B34J, B34K) picked with an
-' item. The industrial sales invoice (Form130) saved again and with a mistyped rate. The profit stored for an order's
+' item and the item's stock panel with a store without an English name. The industrial sales invoice (Form130) saved
+' again, with a mistyped rate and its line's options after a header click. The store check of Form115 and Form263
+' (Chek_store). The profit stored for an order's
 ' (Form143) line in a second unit, an order's remaining amount typed with the divisor discount and the layout an order
 ' prints on. A sales return's (Form176) line profit in a second unit and its net with VAT. Bundles picked with an item
 ' in Form251 too, and an item picked after a bundle in Form263. The customer card (Form247) saved again keeps what its
@@ -400,6 +402,81 @@ Public Class SalesFaultsTests
         Tool(inv, "ToolStripButton2").PerformClick()
         Application.DoEvents()
         Assert.Equal(before, {Rows("select * from history").Count, Rows("select * from drarador36").Count})
+    End Sub
+
+    ' An industrial sales invoice's (Form130) two lines clicked, then a click on the code column's header, then a click
+    ' on the line of B1301: that line still has one options row (drarador028), as the lines keep their places (the
+    ' header click sorted them, and the click stored a second row for B1301 under its new place).
+    <Fact>
+    Public Sub AnIndustrialInvoicesLineKeepsItsOptionsAfterAHeaderClick()
+        Dim inv = Industrial("")
+        Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+        Dim mouseUp = Sub(row As DataGridViewRow)
+                          g.CurrentCell = row.Cells("Column1")
+                          g.GetType().GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                          Application.DoEvents()
+                      End Sub
+        Try
+            For Each c In {"0|B1302", "1|B1301"}
+                Dim row = g.Rows(CInt(c.Split("|"c)(0)))
+                row.Cells("Column1").Value = c.Split("|"c)(1) : row.Cells("Column2").Value = "ستارة ب130" : row.Cells("Column22").Value = "1"
+                mouseUp(row)
+            Next
+            Dim header = g.Columns("Column1").Index
+            g.GetType().GetMethod("OnColumnHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellMouseEventArgs(header, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+            Application.DoEvents()
+            mouseUp(g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Column1").Value) = "B1301"))
+            Assert.True(Rows("select * from drarador028 where taa01 = 'B1301'").Count = 1, String.Join(" // ", boxes.Texts))
+        Finally
+            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from drarador028 where taa01 in ('B1301', 'B1302')", cn)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
+    ' A VAT sales invoice's (Form103) line of B34S while a store has no English name (sname1 NULL): the item's stock
+    ' panel (ListView4) stops at that store and its message is shown (it stopped with no word).
+    <Fact>
+    Public Sub TheItemsStockPanelShowsWhyItStopped()
+        Dim exec = Sub(sql As String)
+                       Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+                           cn.Open()
+                           cmd.ExecuteNonQuery()
+                       End Using
+                   End Sub
+        exec("insert into stores1 (snumber, sname, sdef) values ('9976', 'مستودع ب76', '0')")
+        Try
+            Dim inv = Invoice("1")
+            boxes.Texts.Clear()
+            Line(inv, "B34S", "1")
+            Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+            g.CurrentCell = g.Rows(0).Cells("Column2")
+            g.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Application.DoEvents()
+            Assert.True(boxes.Texts.Any(Function(t) t.Contains("DBNull")), String.Join(" // ", boxes.Texts))
+        Finally
+            exec("delete from stores1 where snumber = '9976'")
+        End Try
+    End Sub
+
+    ' The store check (Chek_store) of the purchase invoice (Form115) and of the sales invoice (Form263): a line whose
+    ' store (Column11) is no store gets the invoice's store; its tax rate (Form115's Column21) or total (Form263's
+    ' Column10) stays (the check read and overwrote those columns).
+    <Fact>
+    Public Sub TheStoreCheckSetsTheLinesStore()
+        For Each screen In {"Form115|Column21", "Form263|Column10"}
+            Dim p = screen.Split("|"c)
+            Dim inv = If(p(0) = "Form263", Invoice("0"), Open("Form115", Sub() ProgramFixture.ClickMenu(program.MainForm(), "ButtonItem0405")))
+            Dim g = Ctl(Of DataGridView)(inv, "DataGridView1")
+            g.Rows(0).Cells(p(1)).Value = "15"
+            g.Rows(0).Cells("Column11").Value = "لا مستودع ب34"
+            inv.GetType().GetField("cr11", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(inv, 0)
+            inv.GetType().GetMethod("Chek_store").Invoke(inv, Nothing)
+            Assert.Equal("15", CStr(g.Rows(0).Cells(p(1)).Value))
+            Assert.Equal(Ctl(Of ComboBox)(inv, "ComboBox2").Text.Trim, CStr(g.Rows(0).Cells("Column11").Value))
+            inv.Close()
+        Next
     End Sub
 
     ' An order (Form143) line sold in the item's second unit (a box of 12, B34W, typed by the box's code B34X) stores the
