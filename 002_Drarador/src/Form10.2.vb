@@ -7,6 +7,21 @@ Partial Public Class Form10
         Dim c As Integer
         Try
 
+            ' Both checks come before any setting is assigned, so leaving here keeps the settings in
+            ' memory as they are in the database.
+            If TextBox3.Text.Trim = "" Then
+                MsgBox("الرجاء تحديد حساب البضاعة والمخزون طرف الميزانية في خيارات الملف اولا", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
+                TextBox3.Select()
+                TextBox3.Focus()
+                Exit Sub
+            End If
+
+            If MessageBox.Show("هل تريد حفظ التعديلات ؟", "تنبيه",
+             MessageBoxButtons.OKCancel, MessageBoxIcon.Information,
+             MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> DialogResult.OK Then
+                Exit Sub
+            End If
+
             If CheckBox2.Checked = False Then
                 use_valid = 0
             Else
@@ -73,22 +88,6 @@ Partial Public Class Form10
             bas159 = ComboBox1.Text.Trim
             ' Dates are stored as text in year/month/day order.
             ffdate = Format(DateTimePicker1.Value, "yyyy/MM/dd")
-
-            ' Every setting assigned above this check keeps its new value in memory even when the
-            ' method exits here or at the confirmation below. Only the database writes are
-            ' skipped.
-            If TextBox3.Text.Trim = "" Then
-                MsgBox("الرجاء تحديد حساب البضاعة والمخزون طرف الميزانية في خيارات الملف اولا", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
-                TextBox3.Select()
-                TextBox3.Focus()
-                Exit Sub
-            End If
-
-            If MessageBox.Show("هل تريد حفظ التعديلات ؟", "تنبيه",
-             MessageBoxButtons.OKCancel, MessageBoxIcon.Information,
-             MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) <> DialogResult.OK Then
-                Exit Sub
-            End If
 
             ' Zero, negative or non-numeric input is stored as 1, so this value and the four below
             ' are never below 1.

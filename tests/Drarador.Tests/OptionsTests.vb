@@ -144,6 +144,34 @@ Public Class OptionsTests
         End Using
     End Sub
 
+    ' File options (Form10): multiple units (CheckBox4, bas28) changed, then the save left at the empty stock account
+    ' and, with an account, at Cancel in the confirmation: the program keeps the setting it had (it took the changed
+    ' one in memory while the database kept the old one).
+    <Fact>
+    Public Sub FileOptionsLeftUnsavedKeepTheSettings()
+        Dim f = program.MainForm()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim was = bas28
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.Cancel}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem1301")
+                Application.DoEvents()
+                Dim screen = Application.OpenForms.OfType(Of Form10)().Single()
+                screen.CheckBox4.Checked = (was = 0)
+                screen.TextBox3.Text = ""
+                screen.ToolStripButton2.PerformClick()
+                Assert.Equal(was, bas28)
+                screen.TextBox3.Text = "SwStock"
+                screen.ToolStripButton2.PerformClick()
+                Assert.Contains("هل تريد حفظ التعديلات ؟", boxes.Texts)
+                Assert.Equal(was, bas28)
+            Finally
+                bas28 = was
+                ProgramFixture.CloseOpened(before)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>Saves the open invoice options (Label7), with the material-issue credit account the save asks for.</summary>
     Private Shared Sub Save(screen As Form)
         Dim credit = Ctl(Of TextBox)(screen, "TextBox36")
