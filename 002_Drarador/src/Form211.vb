@@ -46,6 +46,11 @@ Public Class Form211
     ''' found.
     ''' </summary>
     Dim boi As String
+    ''' <summary>
+    ''' While set, delet_record1 and insert_record001 run on this transaction's connection.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
+    Dim rec_insert_failed As Boolean
     Dim dtt1 As String
     Dim dtt2 As String
     Dim dtt4 As String
@@ -614,6 +619,7 @@ Public Class Form211
             If boi = "n" Then
 
                 Call saave()
+                If rec_insert_failed Then Exit Sub
 
                 ' Notices go out only after the row is written, so a send failure never undoes the
                 ' save.
@@ -637,6 +643,7 @@ Public Class Form211
                 End If
 
                 Call updatee(bba)
+                If rec_insert_failed Then Exit Sub
 
                 If send_sms = 1 Then
                     smms()
@@ -851,6 +858,7 @@ Public Class Form211
             ' position 23 the status "1". The argument order must stay in step with updatee and
             ' lod_card.
             insert_record001("drarador46", ijl, dtt1, ToolStripLabel4.Text, TextBox1.Text.Trim, dtt2, TextBox2.Text.Trim, TextBox7.Text.Trim, kind_mint_1, TextBox6.Text.Trim, TextBox3.Text.Trim, Label1.Text, Label16.Text, Label9.Text, Label21.Text, Label15.Text, Label19.Text, Label37.Text, ComboBox2.Text, dtt4, dtt5, dtt6, kind_mint, "1", Label29.Text, Label34.Text, Label32.Text, Label35.Text, Label38.Text, kind_mint_2, Label46.Text, Label47.Text, Label50.Text, Label41.Text, Label40.Text, Label43.Text, kind_mint_3, "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            If rec_insert_failed Then Exit Sub
 
             MsgBox("تم اضافة البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
@@ -862,8 +870,14 @@ Public Class Form211
         oCmd = New SqlCommand
         oCmd.Connection = New SqlConnection(CSUD)
         Dim sqlCmd As New SqlCommand("", oCmd.Connection)
+        rec_insert_failed = False
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                sqlCmd.Connection = sqlTrans.Connection
+                sqlCmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             Dim values() As String = {t1, t2, t3, t4, t5, t6, t7, t8, t9, t10, t11, t12, t13, t14, t15, t16, t17, t18, t19, t20, t21, t22, t23, t24, t25, t26, t27, t28, t29, t30, t31, t32, t33, t34, t35, t36, t37, t38, t39, t40, t41, t42, t43, t44, t45, t46, t47, t48, t49, t50}
             Dim m_insert As New StringBuilder("insert into " & table_name & " values ( ")
             For i = 1 To values.Length
@@ -875,7 +889,7 @@ Public Class Form211
             sqlCmd.CommandText = m_insert.ToString
             sqlCmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            rec_insert_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4209")
 
         Finally
@@ -886,12 +900,26 @@ Public Class Form211
     ''' An edit is a delete of the row with this id followed by a full insert under the same id, so
     ''' every column has to be passed again. Positions 19 to 21 take Label24, Label25 and Label51,
     ''' which lod_card filled from taa19 to taa21. That keeps the original entry stamp through the
-    ''' edit. Position 23 keeps the loaded case_open.
+    ''' edit. Position 23 keeps the loaded case_open. The delete and the insert run in one
+    ''' transaction, so a failed insert keeps the old row and no success message follows.
     ''' </summary>
     Sub updatee(ByVal t1 As Integer)
         Try
-            delet_record1("drarador46", "taa01", t1)
-            insert_record001("drarador46", t1, dtt1, ToolStripLabel4.Text, TextBox1.Text.Trim, dtt2, TextBox2.Text.Trim, TextBox7.Text.Trim, kind_mint_1, TextBox6.Text.Trim, TextBox3.Text.Trim, Label1.Text, Label16.Text, Label9.Text, Label21.Text, Label15.Text, Label19.Text, Label37.Text, ComboBox2.Text, Label24.Text, Label25.Text, Label51.Text, kind_mint, case_open, Label29.Text, Label34.Text, Label32.Text, Label35.Text, Label38.Text, kind_mint_2, Label46.Text, Label47.Text, Label50.Text, Label41.Text, Label40.Text, Label43.Text, kind_mint_3, "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Dim cn As New SqlConnection(CSUD)
+            cn.Open()
+            sqlTrans = cn.BeginTransaction()
+            Try
+                delet_record1("drarador46", "taa01", t1)
+                insert_record001("drarador46", t1, dtt1, ToolStripLabel4.Text, TextBox1.Text.Trim, dtt2, TextBox2.Text.Trim, TextBox7.Text.Trim, kind_mint_1, TextBox6.Text.Trim, TextBox3.Text.Trim, Label1.Text, Label16.Text, Label9.Text, Label21.Text, Label15.Text, Label19.Text, Label37.Text, ComboBox2.Text, Label24.Text, Label25.Text, Label51.Text, kind_mint, case_open, Label29.Text, Label34.Text, Label32.Text, Label35.Text, Label38.Text, kind_mint_2, Label46.Text, Label47.Text, Label50.Text, Label41.Text, Label40.Text, Label43.Text, kind_mint_3, "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+                If rec_insert_failed Then sqlTrans.Rollback() Else sqlTrans.Commit()
+            Catch
+                sqlTrans.Rollback()
+                Throw
+            Finally
+                sqlTrans = Nothing
+                cn.Close()
+            End Try
+            If rec_insert_failed Then Exit Sub
 
             MsgBox("تم تعديل البطاقة بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
@@ -910,9 +938,15 @@ Public Class Form211
         Dim sqlCmd As New SqlCommand(m_delete1, oCmd.Connection)
         sqlCmd.Parameters.AddWithValue("@value", If(t2, ""))
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                sqlCmd.Connection = sqlTrans.Connection
+                sqlCmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             sqlCmd.ExecuteNonQuery()
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4210")
         Finally
             oCmd.Connection.Close()

@@ -160,6 +160,46 @@ Public Class CrmAndContractsTests
                     End Sub)
     End Sub
 
+    ' Support call (Form211, whose save first checks the SMS account on a server that is not here): an edit whose
+    ' insert fails keeps the call as it was and shows no success message (the old row was deleted and lost).
+    <Fact>
+    Public Sub ASupportCallWhoseEditCannotBeWrittenIsKept()
+        program.MainForm()
+        WithScreens(Sub(boxes)
+                        Dim c = CType(Opened("Form211", Sub() Call New Form211().Show()), Form211)
+                        Try
+                            c.TextBox1.Text = "SwCallKept"
+                            c.saave()
+                            Dim n = CInt(Rows("select * from drarador46 where taa04 = 'SwCallKept'").Single()("taa01"))
+                            boxes.Texts.Clear()
+                            Execute("alter table drarador46 add g4extra varchar(10)")
+                            Try
+                                c.TextBox1.Text = "SwCallEdited"
+                                c.updatee(n)
+                            Finally
+                                Execute("alter table drarador46 drop column g4extra")
+                            End Try
+                            Assert.Equal("SwCallKept", CStr(Rows("select * from drarador46 where taa01 = " & n).Single()("taa04")))
+                            Assert.DoesNotContain("تم تعديل البطاقة بنجاح", boxes.Texts)
+                        Finally
+                            Execute("delete from drarador46 where taa04 in ('SwCallKept', 'SwCallEdited')")
+                        End Try
+                    End Sub)
+    End Sub
+
+    Private Shared Function Rows(sql As String) As List(Of DataRow)
+        Dim ds As New DataSet
+        Call New SqlDataAdapter(sql, CSUD).Fill(ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    Private Shared Sub Execute(sql As String)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
         Application.DoEvents()
