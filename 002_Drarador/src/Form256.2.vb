@@ -25,6 +25,7 @@ Partial Public Class Form256
                 End If
 
                 saave()
+                If rec_insert_failed Then Exit Sub
                 Call ToolStripButton1_Click(sender, e)
             ElseIf boi = "o" Then
                 If MessageBox.Show("هل تريد تعديل اذن الصرف بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information,
@@ -65,9 +66,10 @@ Partial Public Class Form256
                     hdh = 0
                 End If
                 insert_record1("drarador50", blll, ComboBox21.Text, TextBox1.Text.Trim, ComboBox1.Text, ComboBox3.Text.Trim, TextBox4.Text.Trim, TextBox2.Text.Trim, TextBox8.Text.Trim, ComboBox19.Text, DataGridView1.Rows(cvvv0).Cells("Column1").Value, DataGridView1.Rows(cvvv0).Cells("Column2").Value, DataGridView1.Rows(cvvv0).Cells("Column3").Value, DataGridView1.Rows(cvvv0).Cells("Column4").Value, DataGridView1.Rows(cvvv0).Cells("Column5").Value, DataGridView1.Rows(cvvv0).Cells("Column6").Value, DataGridView1.Rows(cvvv0).Cells("Column7").Value, Label26.Text, Label25.Text, Label7.Text, TextBox10.Text.Trim, TextBox5.Text.Trim, TextBox11.Text.Trim, TextBox12.Text.Trim, TextBox13.Text.Trim, TextBox14.Text.Trim, ToolStripComboBox2.Text, ToolStripComboBox4.Text, dtt1, ComboBox2.Text, ToolStripLabel4.Text, "", ComboBox4.Text.Trim, chh12, "", ComboBox5.Text, TextBox3.Text.Trim, Val(Label18.Text), hdh, ComboBox6.Text, TextBox6.Text.Trim, "", "", "", "", "", "", "", "", "", "")
+                If rec_insert_failed Then Exit Sub
             Next
-            ' Rows are inserted one by one with no transaction; if a later insert throws, the rows
-            ' already written stay.
+            ' Rows are inserted one by one with no transaction; if a later insert fails, the rows
+            ' already written stay, and the save stops there with no success message.
             MsgBox("تم اضافة اذن الصرف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5554")
@@ -93,7 +95,7 @@ Partial Public Class Form256
     End Sub
     ''' <summary>
     ''' Deletes the rows of table_name where column t1 equals t2, opening and closing its own
-    ''' connection.
+    ''' connection, or on sqlTrans while that is set.
     ''' </summary>
     Sub delet_record1(ByVal table_name As String, ByVal t1 As String, t2 As String)
         oCmd = New SqlCommand()
@@ -107,9 +109,15 @@ Partial Public Class Form256
         ocm3 = New SqlCommand(sqlr, oCmd.Connection)
         ocm3.Parameters.AddWithValue("@t2", t2)
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                ocm3.Connection = sqlTrans.Connection
+                ocm3.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             ocm3.ExecuteNonQuery()
         Catch ex As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5561")
         Finally
             ' Runs on success and failure alike, so the connection is closed either way.

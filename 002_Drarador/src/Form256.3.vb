@@ -13,6 +13,12 @@ Imports JbsaPrintDataGridView
 Partial Public Class Form256
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' While set, delet_record1 and insert_record1 run on this transaction's connection.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
+    Dim rec_insert_failed As Boolean
+
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         Try
             Dim word As String
@@ -468,8 +474,14 @@ Partial Public Class Form256
         oCmd.Connection = New SqlConnection(CSUD)
         Dim vCmd As New SqlCommand("", oCmd.Connection)
 
+        rec_insert_failed = False
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                vCmd.Connection = sqlTrans.Connection
+                vCmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
 
             ' All 50 values are always sent. A Nothing value is stored as an empty string, so the
             ' table must take exactly 50 values in this order.
@@ -485,6 +497,7 @@ Partial Public Class Form256
             vCmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            rec_insert_failed = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A5555")
             Exit Sub
         Finally
@@ -499,69 +512,83 @@ Partial Public Class Form256
 
         Try
 
-            ' Every stored line of request t1 is deleted, and each grid row is then inserted again
-            ' as a new line.
-            delet_record1("drarador50", "taa01", t1)
+            Dim cn As New SqlConnection(CSUD)
+            cn.Open()
+            sqlTrans = cn.BeginTransaction()
+            Try
+                ' Every stored line of request t1 is deleted, and each grid row is then inserted again
+                ' as a new line, all in one transaction: a failed insert keeps the stored lines.
+                delet_record1("drarador50", "taa01", t1)
 
-            Lap_datagridveiw1()
+                Lap_datagridveiw1()
 
 
-            ' Lap_datagridveiw1 runs first, and cr11 is read after it as the last grid row index
-            ' to save.
-            For no1 As Integer = ("0") To cr11
-                ' Only the first line of the request gets hdh = 1; every later line gets 0.
-                If no1 = 0 Then
-                    hdh = 1
-                Else
-                    hdh = 0
-                End If
+                ' Lap_datagridveiw1 runs first, and cr11 is read after it as the last grid row index
+                ' to save.
+                For no1 As Integer = ("0") To cr11
+                    ' Only the first line of the request gets hdh = 1; every later line gets 0.
+                    If no1 = 0 Then
+                        hdh = 1
+                    Else
+                        hdh = 0
+                    End If
 
-                ' Arguments are positional and follow column order. For example, the 2nd argument
-                ' (ComboBox21) lands in taa02, the 29th (ComboBox2) in taa29 and the 32nd
-                ' (ComboBox4) in taa32. These are the columns the suggestion handlers read back as
-                ' defaults.
-                insert_record1("drarador50",
-                          t1,
-                          ComboBox21.Text,
-                           TextBox1.Text.Trim(),
-                           ComboBox1.Text,
-                           ComboBox3.Text.Trim(),
-                           TextBox4.Text.Trim(),
-                           TextBox2.Text.Trim(),
-                           TextBox8.Text.Trim(),
-                           ComboBox19.Text,
-                            DataGridView1.Rows(no1).Cells("Column1").Value,
-                             DataGridView1.Rows(no1).Cells("Column2").Value,
-                             DataGridView1.Rows(no1).Cells("Column3").Value,
-                             DataGridView1.Rows(no1).Cells("Column4").Value,
-                             DataGridView1.Rows(no1).Cells("Column5").Value,
-                             DataGridView1.Rows(no1).Cells("Column6").Value,
-                           DataGridView1.Rows(no1).Cells("Column7").Value,
-                           Label26.Text,
-                           Label25.Text,
-                           Label7.Text,
-                           TextBox10.Text.Trim(),
-                           TextBox5.Text.Trim(),
-                           TextBox11.Text.Trim(),
-                           TextBox12.Text.Trim(),
-                           TextBox13.Text.Trim(),
-                           TextBox14.Text.Trim(),
-                           ToolStripComboBox2.Text,
-                           ToolStripComboBox4.Text,
-                         dtt1, ComboBox2.Text,
-                              ToolStripLabel4.Text,
-                                       user_name,
-                                       ComboBox4.Text.Trim(),
-                                       chh12,
-                                       "",
-                                       ComboBox5.Text,
-                                       TextBox3.Text.Trim(),
-                                       Val(Label18.Text),
-                                       hdh,
-                                       ComboBox6.Text,
-                                       TextBox6.Text.Trim(), "", "", "", "", "", "", "", "", "", "")
+                    ' Arguments are positional and follow column order. For example, the 2nd argument
+                    ' (ComboBox21) lands in taa02, the 29th (ComboBox2) in taa29 and the 32nd
+                    ' (ComboBox4) in taa32. These are the columns the suggestion handlers read back as
+                    ' defaults.
+                    insert_record1("drarador50",
+                              t1,
+                              ComboBox21.Text,
+                               TextBox1.Text.Trim(),
+                               ComboBox1.Text,
+                               ComboBox3.Text.Trim(),
+                               TextBox4.Text.Trim(),
+                               TextBox2.Text.Trim(),
+                               TextBox8.Text.Trim(),
+                               ComboBox19.Text,
+                                DataGridView1.Rows(no1).Cells("Column1").Value,
+                                 DataGridView1.Rows(no1).Cells("Column2").Value,
+                                 DataGridView1.Rows(no1).Cells("Column3").Value,
+                                 DataGridView1.Rows(no1).Cells("Column4").Value,
+                                 DataGridView1.Rows(no1).Cells("Column5").Value,
+                                 DataGridView1.Rows(no1).Cells("Column6").Value,
+                               DataGridView1.Rows(no1).Cells("Column7").Value,
+                               Label26.Text,
+                               Label25.Text,
+                               Label7.Text,
+                               TextBox10.Text.Trim(),
+                               TextBox5.Text.Trim(),
+                               TextBox11.Text.Trim(),
+                               TextBox12.Text.Trim(),
+                               TextBox13.Text.Trim(),
+                               TextBox14.Text.Trim(),
+                               ToolStripComboBox2.Text,
+                               ToolStripComboBox4.Text,
+                             dtt1, ComboBox2.Text,
+                                  ToolStripLabel4.Text,
+                                           user_name,
+                                           ComboBox4.Text.Trim(),
+                                           chh12,
+                                           "",
+                                           ComboBox5.Text,
+                                           TextBox3.Text.Trim(),
+                                           Val(Label18.Text),
+                                           hdh,
+                                           ComboBox6.Text,
+                                           TextBox6.Text.Trim(), "", "", "", "", "", "", "", "", "", "")
 
-            Next
+                    If rec_insert_failed Then Exit For
+                Next
+                If rec_insert_failed Then sqlTrans.Rollback() Else sqlTrans.Commit()
+            Catch
+                sqlTrans.Rollback()
+                Throw
+            Finally
+                sqlTrans = Nothing
+                cn.Close()
+            End Try
+            If rec_insert_failed Then Exit Sub
             ToolStripLabel9.Text = user_name
             MsgBox("تم تعديل اذن الصرف بنجاح", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight, "تنبيه")
         Catch ex As Exception

@@ -161,6 +161,56 @@ Public Class NewCompanyBillAssetTests
     End Sub
 
     ' Types each COLUMN|value into the grid's row, as a user does (the edit's end runs CellEndEdit).
+    ' Vouchers > Payment orders: with its lines' rows not writable, an edit keeps the request's stored line and a new
+    ' request stays on screen, neither with a success message (the edit deleted the lines, lost them and reported
+    ' success; the new request reported success and was cleared).
+    <Fact>
+    Public Sub APaymentOrderWhoseLinesCannotBeWrittenIsKept()
+        Dim f = program.MainForm()
+        AStore()
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using boxes As New MessageBoxes With {.Reply = DialogResult.OK}
+            Try
+                ProgramFixture.ClickMenu(f, "ButtonItem0307")
+                Dim p = Application.OpenForms.OfType(Of Form256)().Single()
+                p.TextBox1.Text = "b90k payee"
+                Cells(p.DataGridView1, 0, "Column1|b90k paper", "Column2|1", "Column3|5")
+                p.ToolStripButton2.PerformClick()
+                Application.DoEvents()
+                Dim number = CInt(Val(Rows("select * from drarador50 where taa03 = 'b90k payee'")(0)("taa01")))
+                p.lod_card(number)
+                boxes.Texts.Clear()
+                Execute("alter table drarador50 add g4extra varchar(10)")
+                Try
+                    Cells(p.DataGridView1, 0, "Column3|7")
+                    p.ToolStripButton2.PerformClick()
+                    Application.DoEvents()
+                    p.ToolStripButton1.PerformClick()
+                    p.TextBox1.Text = "b90k new payee"
+                    Cells(p.DataGridView1, 0, "Column1|b90k ink", "Column2|1", "Column3|3")
+                    p.ToolStripButton2.PerformClick()
+                    Application.DoEvents()
+                Finally
+                    Execute("alter table drarador50 drop column g4extra")
+                End Try
+                Assert.Equal("5", CStr(Rows("select * from drarador50 where taa03 = 'b90k payee'")(0)("taa12")))
+                Assert.Equal("b90k new payee", p.TextBox1.Text)
+                Assert.DoesNotContain("تم تعديل اذن الصرف بنجاح", boxes.Texts)
+                Assert.DoesNotContain("تم اضافة اذن الصرف بنجاح", boxes.Texts)
+            Finally
+                ProgramFixture.CloseOpened(before)
+                Execute("delete from drarador50 where taa03 like 'b90k%'")
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Sub Execute(sql As String)
+        Using cn As New SqlConnection(CSUD), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
     Private Shared Sub Cells(g As DataGridView, row As Integer, ParamArray values As String())
         For Each c In values
             Dim p = c.Split("|"c)
