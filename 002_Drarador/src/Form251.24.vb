@@ -272,8 +272,8 @@ Partial Public Class Form251
                 MsgBox("تمت عملية الحذف بنجاح", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "تنبيه")
             End If
         Catch ex As Exception
-            ' Errors inside Delet_record90 are shown there and do not reach this handler, so
-            ' the success message still appears after them. Errors caught here stop the
+            ' Errors inside Delet_record90 are shown there and do not reach this handler; they
+            ' set del_fail, so the success message is left out. Errors caught here stop the
             ' sequence with the earlier deletes already committed.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A2562")
         Finally
