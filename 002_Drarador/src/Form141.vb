@@ -391,7 +391,9 @@ Public Class Form141
             ' With EditOnEnter, a click on a checkbox is not in the cell's Value until the edit is
             ' committed, so EndEdit must run before the loop reads Column10.
             DataGridView1.EndEdit()
-            For IX As Integer = 0 To cr11
+            ' The rows are walked from the last one up, so RemoveAt shifts only rows already
+            ' read.
+            For IX As Integer = cr11 To 0 Step -1
                 If DataGridView1(0, IX).Value = True Then
                     Dim aa2, aa3 As String
                     ' aa2 and aa3 are read before RemoveAt because removing the row shifts every
@@ -404,12 +406,12 @@ Public Class Form141
                     ' when the update fails.
                     update_record15("drarador36", "taa47", "2", "taa07", aa3, "taa01", aa2)
                     delet_record90("bshow2", "bshow4", aa2, "bshow3", aa3)
-                    ' This reload rebuilds the grid from bshow2 with every checkbox cleared, so
-                    ' the rest of the loop reads the reloaded rows.
-                    Process1_Exited(sender, e)
                 End If
 
             Next
+            ' The grid is rebuilt from bshow2 once every ticked order is done, since the reload
+            ' clears every checkbox.
+            Process1_Exited(sender, e)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DorroRio - A4204")
         End Try

@@ -76,6 +76,31 @@ Public Class FactoriesAndGoodsInvoicesTests
                     End Sub)
     End Sub
 
+    ' Industry > operating orders table (Form141): two ticked orders are both returned, their rows deleted (the grid
+    ' was reloaded after the first, its ticks cleared, so only the first went).
+    <Fact>
+    Public Sub TwoTickedOrdersAreBothReturned()
+        Dim f = program.MainForm()
+        Try
+            AccountsTests.AddRow("drarador029", "taa01=g4Plant", "taa02=g4Plant")
+            For Each n In {"9401", "9402", "9403"}
+                AccountsTests.AddRow("bshow2", "bshow3=g4Branch", "bshow4=" & n, "bshow11=printed", "bshow14=g4Plant", "bshow15=1")
+            Next
+            WithScreens(Sub(boxes)
+                            Dim w = CType(Opened("Form141", Sub() ProgramFixture.ClickMenu(f, "ButtonItem97")), Form141)
+                            w.ComboBox14.SelectedIndex = w.ComboBox14.Items.IndexOf("g4Plant")
+                            w.DataGridView1.CurrentCell = w.DataGridView1.Rows(1).Cells("Column1")
+                            w.DataGridView1.Rows(0).Cells("Column10").Value = True
+                            w.DataGridView1.Rows(2).Cells("Column10").Value = True
+                            w.ToolStripButton10.PerformClick()
+                        End Sub)
+            Assert.Equal({"9402"}, Rows("select * from bshow2 where bshow3 = 'g4Branch'").Select(Function(r) CStr(r("bshow4"))).ToArray())
+        Finally
+            Rows("delete from bshow2 where bshow3 = 'g4Branch'")
+            Rows("delete from drarador029 where taa01 = 'g4Plant'")
+        End Try
+    End Sub
+
     ' Invoices > opening goods invoice (Form80) opens to a new invoice for a user whose input-language option is still
     ' unset, as a new company's is (its Load compared it as a number: A2185 'Conversion from string ""', and stopped
     ' before the new invoice).
@@ -158,7 +183,7 @@ Public Class FactoriesAndGoodsInvoicesTests
     Private Shared Function Rows(sql As String) As List(Of DataRow)
         Dim ds As New DataSet
         Call New SqlDataAdapter(sql, CSUD).Fill(ds)
-        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+        Return If(ds.Tables.Count = 0, New List(Of DataRow), ds.Tables(0).Rows.Cast(Of DataRow)().ToList())
     End Function
 
     ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
