@@ -18,6 +18,11 @@ Partial Public Class Form144
     Dim chh2 As Integer
     Dim vda, bba As Integer
     Private snnb, mmda As String
+    ''' <summary>
+    ''' While set, delet_record4 and insert_record_drarador012 run on this transaction's connection
+    ''' and hand their errors to the caller.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
         Try
             If MessageBox.Show("هل تريد حفظ العقد بالتأكيد", "تنبيه", MessageBoxButtons.OKCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, _
@@ -73,6 +78,12 @@ Partial Public Class Form144
                     Else
                         nnb = 1
                     End If
+                    ' The header, terms and notes are written in one transaction, so a failed insert
+                    ' leaves no part of the contract and no success message follows.
+                    Dim cn As New SqlConnection(CSUD)
+                    cn.Open()
+                    sqlTrans = cn.BeginTransaction()
+                    Try
                     ' This writes the header row, tagged "رأس". Arguments are positional, so their
                     ' order must match the parameter list of insert_record_drarador012 exactly.
                     ' The amount (TextBox19) goes into taa17 and, as the contract's first payment,
@@ -135,6 +146,14 @@ Partial Public Class Form144
                         "", "", "", "", "", "", "", "", "", "", _
                         "", "")
                     Next
+                    sqlTrans.Commit()
+                    Catch
+                        sqlTrans.Rollback()
+                        Throw
+                    Finally
+                        sqlTrans = Nothing
+                        cn.Close()
+                    End Try
                     MsgBox("تم اضافة العقد بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
                     ToolStripButton1_Click(sender, e)
                 Else
@@ -152,7 +171,13 @@ Partial Public Class Form144
                         Dim bnb As Integer = data_row3("serial")
                         ' Every row with this taa01 is deleted first: header, terms and notes.
                         ' They are then written again from the form, so grid rows removed on
-                        ' screen do not survive.
+                        ' screen do not survive. The delete and the inserts run in one
+                        ' transaction, so a failed insert brings the deleted contract back and no
+                        ' success message follows.
+                        Dim cn As New SqlConnection(CSUD)
+                        cn.Open()
+                        sqlTrans = cn.BeginTransaction()
+                        Try
                         delet_record4("drarador012", "taa01", snnb)
                     insert_record_drarador012("drarador012", snnb, ComboBox1.Text.Trim, ComboBox2.Text.Trim, ComboBox3.Text.Trim, TextBox2.Text.Trim, TextBox1.Text.Trim, ComboBox4.Text, ComboBox9.Text.Trim, "", TextBox5.Text.Trim, TextBox18.Text.Trim, ComboBox6.Text.Trim, "", datese2, datese1, "", TextBox19.Text.Trim, Label27.Text, 0, "", 0, "", "", "", "", "", ToolStripLabel4.Text, "رأس", datese3, "", "", "", mmda, "", "", chh2, Val(TextBox20.Text.Trim), "", "", "", "", vda, _
                     TextBox19.Text.Trim, "", "", "", "", "", "", "", "", "", _
@@ -204,12 +229,20 @@ Partial Public Class Form144
                         "", "", "", "", "", "", "", "", "", "", _
                         "", "")
                     Next
+                    sqlTrans.Commit()
+                    Catch
+                        sqlTrans.Rollback()
+                        Throw
+                    Finally
+                        sqlTrans = Nothing
+                        cn.Close()
+                    End Try
                     MsgBox("تم تعديل العقد بنجاح", vbInformation + vbMsgBoxRight, "تنبيه")
                     End If
                 End If
         Catch ex As Exception
-            ' Any exception ends the save here. Rows inserted before the failure are not removed
-            ' by this handler.
+            ' Any exception ends the save here. A failed delete or insert has already rolled its
+            ' transaction back.
             MsgBox(ex.Message, vbExclamation, "DorroRio - R1028")
         End Try
     End Sub
@@ -225,11 +258,18 @@ Partial Public Class Form144
         Dim cmd As SqlCommand = New SqlCommand(strQuery, oCmd.Connection)
         cmd.Parameters.AddWithValue("@t2", t2)
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                cmd.Connection = sqlTrans.Connection
+                cmd.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' Errors are shown and not rethrown, so the caller carries on as if the delete
+            ' Inside the save's transaction the error goes to the save, which rolls back.
+            ' Otherwise it is shown and not rethrown, so the caller carries on as if the delete
             ' succeeded.
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(ex.Message, vbExclamation, "DorroRio - A3197")
         Finally
             oCmd.Connection.Close()

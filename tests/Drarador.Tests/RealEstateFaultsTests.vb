@@ -51,6 +51,31 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
+    ' A rent contract (Form144) edited and saved while its rows can't be written (the table has a column more than the
+    ' save writes) keeps its row, and neither that save nor a new contract's shows its success message (the edit
+    ' deleted the rows first).
+    <Fact>
+    Public Sub ARentContractWhoseRowsCannotBeWrittenIsKept()
+        Dim f = program.MainForm()
+        WithContracts(Sub(boxes)
+                          Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
+                          Contract(k, "RfRentUnwritten")
+                          k.ToolStripButton9.PerformClick()
+                          boxes.Texts.Clear()
+                          Rows("alter table drarador012 add g4extra varchar(10)")
+                          Try
+                              k.TextBox19.Text = "7000"
+                              k.ToolStripButton2.PerformClick()
+                              Contract(k, "RfRentUnwritten New")
+                          Finally
+                              Rows("alter table drarador012 drop column g4extra")
+                          End Try
+                          Assert.Equal("6000", CStr(Rows("select * from drarador012 where taa03 = 'RfRentUnwritten'").Single()("taa17")))
+                          Assert.DoesNotContain("تم تعديل العقد بنجاح", boxes.Texts)
+                          Assert.DoesNotContain("تم اضافة العقد بنجاح", boxes.Texts)
+                      End Sub)
+    End Sub
+
     ' A rent of 1500.105 is written in words with its fraction, "مئة وخمسة" (Module13: a fraction with hundreds and units
     ' but no tens matched no case and was dropped).
     <Fact>
