@@ -275,9 +275,9 @@ Partial Public Class Form189
             ' Set again after the loop so it shows 0 when CheckBox13 is off or when every line was
             ' posted.
             Label39.Text = rec
-            ' Returns come from bill3 with their own bill16 codes: 'i4' for RadioButton1, 'i3' for
-            ' RadioButton2, and no bill16 filter for RadioButton3. They are totalled separately
-            ' into the rtot_ values and rVAT1.
+            ' Returns come from bill3 with their own bill16 codes: 'i4' for RadioButton1, 'i19' for
+            ' RadioButton4, 'i3' for RadioButton2, and no bill16 filter for RadioButton3. They are
+            ' totalled separately into the rtot_ values and rVAT1.
             rtot_b = 0
             rtot_h = 0 : rtot_t = 0 : rtot_d = 0 : rtot_p = 0 : rVAT1 = 0
             If CheckBox1.Checked = True Then
@@ -288,6 +288,12 @@ Partial Public Class Form189
                                 strSQL1 = "select * from bill3 where amo1 = @amo1 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
                             Else
                                 strSQL1 = "select * from bill3 where bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
+                            End If
+                        ElseIf RadioButton4.Checked = True Then
+                            If Label26.Text <> "" Then
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                            Else
+                                strSQL1 = "select * from bill3 where bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
@@ -308,6 +314,12 @@ Partial Public Class Form189
                                 strSQL1 = "select * from bill3 where amo1 = @amo1 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
                             Else
                                 strSQL1 = "select * from bill3 where place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
+                            End If
+                        ElseIf RadioButton4.Checked = True Then
+                            If Label26.Text <> "" Then
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                            Else
+                                strSQL1 = "select * from bill3 where place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
@@ -331,6 +343,12 @@ Partial Public Class Form189
                             Else
                                 strSQL1 = "select * from bill3 where bill40 = @bill40 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
                             End If
+                        ElseIf RadioButton4.Checked = True Then
+                            If Label26.Text <> "" Then
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                            Else
+                                strSQL1 = "select * from bill3 where bill40 = @bill40 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                            End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
                                 strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i3' order by bdate,bnumber ,orderz"
@@ -350,6 +368,12 @@ Partial Public Class Form189
                                 strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
                             Else
                                 strSQL1 = "select * from bill3 where bill40 = @bill40 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i4' order by bdate,bnumber ,orderz"
+                            End If
+                        ElseIf RadioButton4.Checked = True Then
+                            If Label26.Text <> "" Then
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                            Else
+                                strSQL1 = "select * from bill3 where bill40 = @bill40 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then

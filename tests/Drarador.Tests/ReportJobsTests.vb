@@ -170,6 +170,28 @@ Public Class ReportJobsTests
         Assert.Equal({"المبيعات البطاقة"}, Rows("select * from caltevik").Select(Function(x) CStr(x("tba33"))).Distinct())
     End Sub
 
+    ' Stores > detailed daily sales: the card sales option with returns lists a card sale once and no returns (the
+    ' returns took the invoices' query again, so the sale came back as a return and the net was 0).
+    <Fact>
+    Public Sub TheDetailedSalesJournalShowsNoCardReturnsTwice()
+        Dim f = program.MainForm()
+        Try
+            WithScreens(Sub(boxes)
+                            Dim r = Opened("Form189", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0611"))
+                            AccountsTests.AddRow("bill2", "bnumber=94001", "bdate=" & Format(Today, "yyyy/MM/dd"), "bill16=i18", "bkind=مبيع بطاقة",
+                                                 "place=" & Ctl(Of ComboBox)(r, "ComboBox1").Text, "amo=2", "ppu=10", "msum=20", "price=20")
+                            Ctl(Of RadioButton)(r, "RadioButton4").Checked = True
+                            Ctl(Of CheckBox)(r, "CheckBox1").Checked = True
+                            Tool(r, "ToolStripButton1").PerformClick()
+                            Dim grid = Ctl(Of DataGridView)(r, "DataGridView1")
+                            Assert.Single(grid.Rows.Cast(Of DataGridViewRow)().Where(Function(x) CStr(x.Cells("Column3").Value & "") = "94001"))
+                            Assert.Equal("0", Ctl(Of Label)(r, "Label5").Text)
+                        End Sub)
+        Finally
+            Rows("delete from bill2 where bnumber = '94001'")
+        End Try
+    End Sub
+
     ' Stores > most profitable items: the quantity shown for the item is the quantity sold, a part of a unit too.
     <Fact>
     Public Sub TheMostProfitableItemsShowTheQuantitySold()
@@ -301,7 +323,7 @@ Public Class ReportJobsTests
     Private Shared Function Rows(sql As String) As List(Of DataRow)
         Dim ds As New DataSet
         Call New SqlDataAdapter(sql, CSUD).Fill(ds)
-        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+        Return If(ds.Tables.Count = 0, New List(Of DataRow), ds.Tables(0).Rows.Cast(Of DataRow)().ToList())
     End Function
 
     ''' <summary>The texts of every cell of the grid.</summary>
