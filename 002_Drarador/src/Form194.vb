@@ -331,8 +331,9 @@ Public Class Form194
                 TextBox2.Text = data_row3.Item("uname1")
 
             Else
-                ' No unit has this number: the card is cleared, the red notice is shown and serial
-                ' 0 is kept.
+                ' No unit has this number: the card is cleared, the red notice is shown, serial 0
+                ' is kept and boi goes back to "n", so a save stores the card as a new unit.
+                boi = "n"
                 lode_unet_ser = 0
                 ToolStripTextBox1.Text = t1
                 bba = ToolStripTextBox1.Text

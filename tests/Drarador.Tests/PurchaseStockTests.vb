@@ -459,6 +459,25 @@ Public Class PurchaseStockTests
         End Try
     End Sub
 
+    ' Directories > items directory > units (Form194): a unit typed on the new card after its number box was left is
+    ' stored (leaving the box looked the number up, found no unit, and the save then updated serial 0 and said done).
+    <Fact>
+    Public Sub AUnitIsSavedAfterItsNumberBoxWasLeft()
+        Dim f = program.MainForm()
+        Try
+            WithScreens(Sub(boxes)
+                            Dim d = CType(Opened("Form62", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0202")), Form62)
+                            Dim u = CType(Opened("Form194", Sub() d.ToolStripMenuItem7.PerformClick()), Form194)
+                            Raise(u.ToolStripTextBox1.Control, "OnLeave", EventArgs.Empty)
+                            u.TextBox1.Text = "g4Kilo" : u.TextBox2.Text = "g4Kg"
+                            u.ToolStripButton2.PerformClick()
+                        End Sub)
+            Assert.Single(Rows("select * from unites where uname = 'g4Kilo'"))
+        Finally
+            Rows("delete from unites where uname = 'g4Kilo'")
+        End Try
+    End Sub
+
     ' A second store beside the company's first (as FormEventsBTests adds that one); the two store names.
     Private Function TwoStores() As String()
         If Rows("select * from stores1 where sname = 'B26 مستودع'").Count = 0 Then
@@ -548,7 +567,7 @@ Public Class PurchaseStockTests
     Private Shared Function Rows(sql As String) As List(Of DataRow)
         Dim ds As New DataSet
         Call New SqlDataAdapter(sql, CSUD).Fill(ds)
-        Return ds.Tables(0).Rows.Cast(Of DataRow)().ToList()
+        Return If(ds.Tables.Count = 0, New List(Of DataRow), ds.Tables(0).Rows.Cast(Of DataRow)().ToList())
     End Function
 
     ' Runs the steps with the message boxes answered OK, then closes every screen they left open.
