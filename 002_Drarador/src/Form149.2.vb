@@ -16,6 +16,11 @@ Partial Public Class Form149
     Dim datese5 As String
     Dim vda, bba As Integer
     Dim snnb As String
+    ''' <summary>
+    ''' While set, delet_record4 and insert_record_drarador012 run on this transaction's connection
+    ''' and hand their errors to the caller.
+    ''' </summary>
+    Dim sqlTrans As SqlTransaction
     '===============================================================================================================
     Public Sub insert_record_drarador012(ByVal table_name As String, ByVal t1 As String, ByVal t2 As String, ByVal t3 As String, ByVal t4 As String, ByVal t5 As String, ByVal t6 As String, ByVal t7 As String, ByVal t8 As String, ByVal t9 As String, ByVal t10 As String, ByVal t11 As String, ByVal t12 As String, ByVal t13 As String, ByVal t14 As String, ByVal t15 As String, ByVal t16 As String, ByVal t17 As String, ByVal t18 As String, ByVal t19 As String, ByVal t20 As String, ByVal t21 As String, ByVal t22 As String, ByVal t23 As String, ByVal t24 As String, ByVal t25 As String, ByVal t26 As String, ByVal t27 As String, ByVal t28 As String, ByVal t29 As String, ByVal t30 As String, ByVal t31 As String, ByVal t32 As String, ByVal t33 As String, ByVal t34 As String, ByVal t35 As String, ByVal t36 As String, ByVal t37 As String, ByVal t38 As String, ByVal t39 As String, ByVal t40 As String, ByVal t41 As String, ByVal t42 As String, ByVal t43 As String, ByVal t44 As String, ByVal t45 As String, ByVal t46 As String, ByVal t47 As String, ByVal t48 As String, ByVal t49 As String, ByVal t50 As String, ByVal t51 As String, ByVal t52 As String, ByVal t53 As String, ByVal t54 As String, ByVal t55 As String, ByVal t56 As String, ByVal t57 As String, ByVal t58 As String, ByVal t59 As String, ByVal t60 As String, ByVal t61 As String, ByVal t62 As String, ByVal t63 As String, ByVal t64 As String, ByVal t65 As String, ByVal t66 As String, ByVal t67 As String, ByVal t68 As String, ByVal t69 As String, ByVal t70 As String, ByVal t71 As String, ByVal t72 As String, ByVal t73 As String, ByVal t74 As String, ByVal t75 As String, ByVal t76 As String, ByVal t77 As String, ByVal t78 As String, ByVal t79 As String, ByVal t80 As String, ByVal t81 As String, ByVal t82 As String, ByVal t83 As String, ByVal t84 As String, ByVal t85 As String, ByVal t86 As String, ByVal t87 As String, ByVal t88 As String, ByVal t89 As String, ByVal t90 As String, ByVal t91 As String, ByVal t92 As String, ByVal t93 As String, ByVal t94 As String, ByVal t95 As String, ByVal t96 As String, ByVal t97 As String, ByVal t98 As String, ByVal t99 As String, ByVal t100 As String, ByVal t101 As String, ByVal t102 As String, ByVal t103 As String, ByVal t104 As String, ByVal t105 As String, ByVal t106 As String, ByVal t107 As String, ByVal t108 As String, ByVal t109 As String, ByVal t110 As String, ByVal t111 As String, ByVal t112 As String, ByVal t113 As String, ByVal t114 As String, ByVal t115 As String, ByVal t116 As String, ByVal t117 As String, ByVal t118 As String, ByVal t119 As String, ByVal t120 As String, ByVal t121 As String, ByVal t122 As String, ByVal t123 As String, ByVal t124 As String, ByVal t125 As String, ByVal t126 As String, ByVal t127 As String, ByVal t128 As String, ByVal t129 As String, ByVal t130 As String, ByVal t131 As String, ByVal t132 As String, ByVal t133 As String, ByVal t134 As String, ByVal t135 As String, ByVal t136 As String, ByVal t137 As String, ByVal t138 As String, ByVal t139 As String, ByVal t140 As String)
         oCmd = New SqlCommand
@@ -36,12 +41,19 @@ Partial Public Class Form149
             ' and notes calls.
             oCom.Parameters.AddWithValue("@t" & (i + 1).ToString(), If(vals(i), ""))
         Next
-        ' Errors are shown but not rethrown. A caller inserting several rows carries on with the
-        ' next one after a failure.
+        ' Inside the save's transaction an error goes to the save, which rolls back. Otherwise
+        ' errors are shown but not rethrown, and a caller inserting several rows carries on with
+        ' the next one after a failure.
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                oCom.Connection = sqlTrans.Connection
+                oCom.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             oCom.ExecuteNonQuery()
         Catch exp As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(exp.Message, MsgBoxStyle.Exclamation, "DorroRio - A3196")
         Finally
             oCmd.Connection.Close()
@@ -110,6 +122,12 @@ Partial Public Class Form149
                     nnb = 1
                 End If
 
+                ' The header, terms and notes are written in one transaction, so a failed insert
+                ' leaves no part of the contract and no success message follows.
+                Dim cn As New SqlConnection(CSUD)
+                cn.Open()
+                sqlTrans = cn.BeginTransaction()
+                Try
                 insert_record_drarador012("drarador012", nnb, Me.ComboBox1.Text.Trim, Me.ComboBox2.Text.Trim, Me.ComboBox3.Text.Trim, Me.TextBox2.Text.Trim, Me.TextBox1.Text.Trim, "", "", "", Me.TextBox5.Text.Trim, "", "", "", datese2, datese1, "", Me.TextBox19.Text.Trim, Me.Label27.Text, 0, "", 0, "", "", "", "", "", Me.ToolStripLabel4.Text, "رأس", datese3, "", "", "", datese4, "", "", "", 0, "", "", "", "", vda, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Me.ComboBox5.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "0", "0", Me.ComboBox8.Text.Trim, Me.TextBox4.Text.Trim, "", Me.TextBox8.Text.Trim, datese5, "", "", "", "", "", "", "", "", "", "", 2, 0, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 ' EndEdit commits a cell still being edited, so its value is read by the loop
                 ' below.
@@ -127,6 +145,14 @@ Partial Public Class Form149
                 For a = 0 To cr12 Step 1
                     insert_record_drarador012("drarador012", nnb, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Me.DataGridView2.Item(0, a).Value, Me.DataGridView2.Item(1, a).Value, "", "ملاحظات", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 Next
+                sqlTrans.Commit()
+                Catch
+                    sqlTrans.Rollback()
+                    Throw
+                Finally
+                    sqlTrans = Nothing
+                    cn.Close()
+                End Try
                 MsgBox("تم اضافة العقد بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                 ToolStripButton1_Click(sender, e)
             Else
@@ -144,8 +170,12 @@ Partial Public Class Form149
                     data_row3 = data_set3.Tables(0).Rows(kk3)
                     Dim kkn As Integer = data_row3("serial")
                     ' An update deletes and re-inserts under the same number instead of editing in
-                    ' place. Each delete and insert opens its own connection and only shows its
-                    ' error, so the steps after a failed one still run.
+                    ' place. The deletes and inserts run in one transaction, so a failed one brings
+                    ' the deleted contract back and no success message follows.
+                    Dim cn As New SqlConnection(CSUD)
+                    cn.Open()
+                    sqlTrans = cn.BeginTransaction()
+                    Try
                     delet_record4("drarador012", "taa01", snnb, "taa88", "2")
                     delet_record4("drarador012", "taa01", snnb, "taa28", "شروط")
                     delet_record4("drarador012", "taa01", snnb, "taa28", "ملاحظات")
@@ -160,6 +190,14 @@ Partial Public Class Form149
                     For a = 0 To cr12 Step 1
                         insert_record_drarador012("drarador012", snnb, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Me.DataGridView2.Item(0, a).Value, Me.DataGridView2.Item(1, a).Value, "", "ملاحظات", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                     Next
+                    sqlTrans.Commit()
+                    Catch
+                        sqlTrans.Rollback()
+                        Throw
+                    Finally
+                        sqlTrans = Nothing
+                        cn.Close()
+                    End Try
                     MsgBox("تم تعديل العقد بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "تنبيه")
                 End If
             End If
@@ -178,9 +216,15 @@ Partial Public Class Form149
         oCom.Parameters.AddWithValue("@v2", If(t2, ""))
         oCom.Parameters.AddWithValue("@v4", If(t4, ""))
         Try
-            oCmd.Connection.Open()
+            If sqlTrans IsNot Nothing Then
+                oCom.Connection = sqlTrans.Connection
+                oCom.Transaction = sqlTrans
+            Else
+                oCmd.Connection.Open()
+            End If
             oCom.ExecuteNonQuery()
         Catch exp As Exception
+            If sqlTrans IsNot Nothing Then Throw
             MsgBox(exp.Message, MsgBoxStyle.Exclamation, "DorroRio - A3197")
         Finally
             oCmd.Connection.Close()

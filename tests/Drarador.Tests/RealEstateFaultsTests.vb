@@ -51,26 +51,33 @@ Public Class RealEstateFaultsTests
                       End Sub)
     End Sub
 
-    ' A rent contract (Form144) edited and saved while its rows can't be written (the table has a column more than the
-    ' save writes) keeps its row, and neither that save nor a new contract's shows its success message (the edit
-    ' deleted the rows first).
+    ' A rent contract (Form144) and a sale contract (Form149) edited and saved while their rows can't be written (the
+    ' table has a column more than the save writes) keep their rows, and neither those saves nor a new contract's show
+    ' their success message (the edit deleted the rows first).
     <Fact>
-    Public Sub ARentContractWhoseRowsCannotBeWrittenIsKept()
+    Public Sub ContractsWhoseRowsCannotBeWrittenAreKept()
         Dim f = program.MainForm()
         WithContracts(Sub(boxes)
                           Dim k = CType(Opened("Form144", Sub() ProgramFixture.ClickMenu(f, "ButtonItem0906")), Form144)
                           Contract(k, "RfRentUnwritten")
                           k.ToolStripButton9.PerformClick()
+                          Dim s = CType(Opened("Form149", Sub() ProgramFixture.ClickMenu(f, "ButtonItem33")), Form149)
+                          s.ComboBox1.Text = "RfUnwritten Seller" : s.ComboBox2.Text = "RfUnwritten Buyer" : s.TextBox19.Text = "500000"
+                          s.ToolStripButton2.PerformClick()
+                          s.ToolStripButton9.PerformClick()
                           boxes.Texts.Clear()
                           Rows("alter table drarador012 add g4extra varchar(10)")
                           Try
                               k.TextBox19.Text = "7000"
                               k.ToolStripButton2.PerformClick()
+                              s.TextBox19.Text = "600000"
+                              s.ToolStripButton2.PerformClick()
                               Contract(k, "RfRentUnwritten New")
                           Finally
                               Rows("alter table drarador012 drop column g4extra")
                           End Try
                           Assert.Equal("6000", CStr(Rows("select * from drarador012 where taa03 = 'RfRentUnwritten'").Single()("taa17")))
+                          Assert.Single(Rows("select * from drarador012 where taa03 = 'RfUnwritten Buyer'"))
                           Assert.DoesNotContain("تم تعديل العقد بنجاح", boxes.Texts)
                           Assert.DoesNotContain("تم اضافة العقد بنجاح", boxes.Texts)
                       End Sub)
