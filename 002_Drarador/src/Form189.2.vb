@@ -291,9 +291,9 @@ Partial Public Class Form189
                             End If
                         ElseIf RadioButton4.Checked = True Then
                             If Label26.Text <> "" Then
-                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             Else
-                                strSQL1 = "select * from bill3 where bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
@@ -317,9 +317,9 @@ Partial Public Class Form189
                             End If
                         ElseIf RadioButton4.Checked = True Then
                             If Label26.Text <> "" Then
-                                strSQL1 = "select * from bill3 where amo1 = @amo1 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and place = @place and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             Else
-                                strSQL1 = "select * from bill3 where place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where place = @place and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
@@ -345,9 +345,9 @@ Partial Public Class Form189
                             End If
                         ElseIf RadioButton4.Checked = True Then
                             If Label26.Text <> "" Then
-                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             Else
-                                strSQL1 = "select * from bill3 where bill40 = @bill40 and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where bill40 = @bill40 and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
@@ -371,9 +371,9 @@ Partial Public Class Form189
                             End If
                         ElseIf RadioButton4.Checked = True Then
                             If Label26.Text <> "" Then
-                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where amo1 = @amo1 and bill40 = @bill40 and place = @place and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             Else
-                                strSQL1 = "select * from bill3 where bill40 = @bill40 and place = @place and bdate >= '" & strtdate & "' and bdate <= '" & enddate & "' and bill16 = 'i19' order by bdate,bnumber ,orderz"
+                                strSQL1 = "select * from bill3 where bill40 = @bill40 and place = @place and bdate >= @strtdate and bdate <= @enddate and bill16 = 'i19' order by bdate,bnumber ,orderz"
                             End If
                         ElseIf RadioButton2.Checked = True Then
                             If Label26.Text <> "" Then
@@ -394,6 +394,8 @@ Partial Public Class Form189
                 data_adapter1.SelectCommand.Parameters.AddWithValue("@amo1", Label26.Text)
                 data_adapter1.SelectCommand.Parameters.AddWithValue("@place", PL)
                 data_adapter1.SelectCommand.Parameters.AddWithValue("@bill40", ComboBox2.Text)
+                data_adapter1.SelectCommand.Parameters.AddWithValue("@strtdate", strtdate)
+                data_adapter1.SelectCommand.Parameters.AddWithValue("@enddate", enddate)
                 data_set1 = New DataSet
                 data_adapter1.Fill(data_set1)
                 kk1 = data_set1.Tables(0).Rows.Count - 1
