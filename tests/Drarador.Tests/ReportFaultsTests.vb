@@ -194,6 +194,30 @@ Public Class ReportFaultsTests
         End Try
     End Sub
 
+    ' The customer claim report (Form226) without a header row for its title stages each grid line with the user's name
+    ' in hamza40, where its print deletes and its preview reads it (the empty header had one value too many before it).
+    <Fact>
+    Public Sub TheCustomerClaimPrintStagesItsLineWithoutAHeaderRow()
+        program.MainForm()
+        Try
+            WithScreens(Sub(boxes)
+                            Dim s = Opened("Form226", Sub() Call New Form226().Show())
+                            Dim grid = Ctl(Of DataGridView)(s, "DataGridView2")
+                            grid.Rows.Add(2)
+                            grid.Rows(0).Cells("Column5").Value = "L226"
+                            Using New PrintDialogs
+                                Opened("Form76", Sub() Tool(s, "ToolStripButton2").PerformClick())
+                            End Using
+                            Dim staged = Rows("select * from caltevik").Where(Function(x) CStr(x("hamza40")) = tarkhname).ToList()
+                            Assert.Equal("L226", CStr(staged.Single()("tba3")))
+                        End Sub)
+        Finally
+            Using cn As New SqlConnection(CSUD), cmd As New SqlCommand("delete from caltevik where tba3 = 'L226' or tba4 = 'L226'", cn)
+                cn.Open() : cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Once: the report headers (the report wizard), the accounts, the invoice options' accounts (saved), the item card,
     ''' a cash sales invoice of 3 and a journal voucher of 40 from the cash account to rent, as a user makes them.
